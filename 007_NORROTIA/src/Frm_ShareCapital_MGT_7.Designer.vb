@@ -1,0 +1,79 @@
+Partial Class Frm_ShareCapital_MGT_7
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents GradientPanel5 As UIComponents.GradientPanel
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label156 As System.Windows.Forms.Label
+    Friend WithEvents txt_1020 As WebControl.WebTextBox
+    Friend WithEvents txt_1021 As WebControl.WebTextBox
+    Friend WithEvents txt_1022 As WebControl.WebTextBox
+    Friend WithEvents Label157 As System.Windows.Forms.Label
+    Friend WithEvents Label158 As System.Windows.Forms.Label
+    Friend WithEvents txt_1025 As WebControl.WebTextBox
+    Friend WithEvents txt_1026 As WebControl.WebTextBox
+    Friend WithEvents txt_1027 As WebControl.WebTextBox
+    Friend WithEvents txt_1028 As WebControl.WebTextBox
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents txt_1029 As WebControl.WebTextBox
+    Friend WithEvents txt_1030 As WebControl.WebTextBox
+    Friend WithEvents Label160 As System.Windows.Forms.Label
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents txt_1031 As WebControl.WebTextBox
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents txt_1032 As WebControl.WebTextBox
+    Friend WithEvents txt_1033 As WebControl.WebTextBox
+    Friend WithEvents txt_1034 As WebControl.WebTextBox
+    Friend WithEvents txt_1035 As WebControl.WebTextBox
+    Friend WithEvents txt_1036 As WebControl.WebTextBox
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents txt_1041 As WebControl.WebTextBox
+    Friend WithEvents txt_1042 As WebControl.WebTextBox
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents Label197 As System.Windows.Forms.Label
+Friend WithEvents Txt_1043 As WebControl.WebTextBox
+    Friend WithEvents Txt_1044 As WebControl.WebTextBox
+Friend WithEvents Txt_1045 As WebControl.WebTextBox
+    Friend WithEvents Txt_1046 As WebControl.WebTextBox
+    Friend WithEvents Label198 As System.Windows.Forms.Label
+Friend WithEvents Txt_1050 As WebControl.WebTextBox
+    Friend WithEvents Txt_1051 As WebControl.WebTextBox
+    Friend WithEvents Txt_1052 As WebControl.WebTextBox
+    Friend WithEvents Txt_1053 As WebControl.WebTextBox
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+Friend WithEvents Txt_1059 As WebControl.WebTextBox
+    Friend WithEvents Txt_1060 As WebControl.WebTextBox
+Friend WithEvents Txt_1061 As WebControl.WebTextBox
+Friend WithEvents Txt_1062 As WebControl.WebTextBox
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents Txt_1063 As WebControl.WebTextBox
+Friend WithEvents Txt_1064 As WebControl.WebTextBox
+    Friend WithEvents Txt_1065 As WebControl.WebTextBox
+Friend WithEvents Txt_1066 As WebControl.WebTextBox
+Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents Txt_1067 As WebControl.WebTextBox
+    Friend WithEvents Txt_1068 As WebControl.WebTextBox
+Friend WithEvents Txt_1069 As WebControl.WebTextBox
+    Friend WithEvents Txt_1070 As WebControl.WebTextBox
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+Friend WithEvents Txt_1071 As WebControl.WebTextBox
+    Friend WithEvents Txt_1072 As WebControl.WebTextBox
+    Friend WithEvents Txt_1073 As WebControl.WebTextBox
+    Friend WithEvents Txt_1074 As WebControl.WebTextBox
+Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents Txt_1075 As WebControl.WebTextBox
+    Friend WithEvents Txt_1076 As WebControl.WebTextBox
+End Class

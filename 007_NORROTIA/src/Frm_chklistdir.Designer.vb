@@ -1,0 +1,139 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_chklistdir
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.chk_1 = New System.Windows.Forms.CheckBox()
+        Me.Chk_2 = New System.Windows.Forms.CheckBox()
+        Me.Chk_3 = New System.Windows.Forms.CheckBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.Chk_4 = New System.Windows.Forms.CheckBox()
+        Me.btn_print = New System.Windows.Forms.Button()
+        Me.btn_Close = New System.Windows.Forms.Button()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'chk_1
+        '
+        Me.chk_1.AutoSize = True
+        Me.chk_1.Location = New System.Drawing.Point(23, 48)
+        Me.chk_1.Name = "chk_1"
+        Me.chk_1.Size = New System.Drawing.Size(126, 17)
+        Me.chk_1.TabIndex = 1
+        Me.chk_1.Text = "AFFIDAVIT DIRECTOR"
+        Me.chk_1.UseVisualStyleBackColor = True
+        '
+        'Chk_2
+        '
+        Me.Chk_2.AutoSize = True
+        Me.Chk_2.Location = New System.Drawing.Point(23, 98)
+        Me.Chk_2.Name = "Chk_2"
+        Me.Chk_2.Size = New System.Drawing.Size(144, 17)
+        Me.Chk_2.TabIndex = 2
+        Me.Chk_2.Text = "CONSENT LETTER DIRECTOR"
+        Me.Chk_2.UseVisualStyleBackColor = True
+        '
+        'Chk_3
+        '
+        Me.Chk_3.AutoSize = True
+        Me.Chk_3.Location = New System.Drawing.Point(23, 146)
+        Me.Chk_3.Name = "Chk_3"
+        Me.Chk_3.Size = New System.Drawing.Size(143, 17)
+        Me.Chk_3.TabIndex = 3
+        Me.Chk_3.Text = "APPOINTMENT DIRECTOR"
+        Me.Chk_3.UseVisualStyleBackColor = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Chk_4)
+        Me.GroupBox1.Controls.Add(Me.Chk_3)
+        Me.GroupBox1.Controls.Add(Me.chk_1)
+        Me.GroupBox1.Controls.Add(Me.Chk_2)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 11)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(387, 229)
+        Me.GroupBox1.TabIndex = 4
+        Me.GroupBox1.TabStop = False
+        '
+        'Chk_4
+        '
+        Me.Chk_4.AutoSize = True
+        Me.Chk_4.Location = New System.Drawing.Point(23, 195)
+        Me.Chk_4.Name = "Chk_4"
+        Me.Chk_4.Size = New System.Drawing.Size(137, 17)
+        Me.Chk_4.TabIndex = 4
+        Me.Chk_4.Text = "NOTICE OF APPOINTMENT"
+        Me.Chk_4.UseVisualStyleBackColor = True
+        '
+        'btn_print
+        '
+        Me.btn_print.BackColor = System.Drawing.Color.Transparent
+        Me.btn_print.Font = New System.Drawing.Font("Times New Roman", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_print.Image = Global.NORROTIA.My.Resources.Resources.Report
+        Me.btn_print.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_print.Location = New System.Drawing.Point(36, 246)
+        Me.btn_print.Name = "btn_print"
+        Me.btn_print.Size = New System.Drawing.Size(89, 32)
+        Me.btn_print.TabIndex = 27
+        Me.btn_print.Text = "OK"
+        Me.btn_print.UseVisualStyleBackColor = False
+        '
+        'btn_Close
+        '
+        Me.btn_Close.BackColor = System.Drawing.Color.Transparent
+        Me.btn_Close.Font = New System.Drawing.Font("Times New Roman", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
+        Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Close.Location = New System.Drawing.Point(323, 246)
+        Me.btn_Close.Name = "btn_Close"
+        Me.btn_Close.Size = New System.Drawing.Size(76, 32)
+        Me.btn_Close.TabIndex = 28
+        Me.btn_Close.Text = "Close"
+        Me.btn_Close.UseVisualStyleBackColor = False
+        '
+        'Frm_chklistdir
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(418, 290)
+        Me.Controls.Add(Me.btn_Close)
+        Me.Controls.Add(Me.btn_print)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "Frm_chklistdir"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.TopMost = True
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents chk_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents btn_Close As System.Windows.Forms.Button
+    Friend WithEvents Chk_4 As System.Windows.Forms.CheckBox
+End Class

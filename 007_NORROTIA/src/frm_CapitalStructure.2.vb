@@ -1,0 +1,177 @@
+Imports W23ACEntity
+Imports WebControl
+Imports WebWinFormsUI.Docking.frm_DockingManager
+Imports Brasatia.Web.WebUtil23AC
+Imports NORROTIA.frm_AdecoXML
+Imports FormResizer
+Imports FormResizer.ResXTranslator
+Imports NORROTIA.MANative
+
+Partial Public Class frm_CapitalStructure
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Shown while FillCapStructData blocks on the data fetch; a new instance is created and
+    ''' disposed for each fill.
+    ''' </summary>
+    Private WaitForm As frm_wait
+    ''' <summary>
+    ''' Both FormType and FYear are set only in SendOption and are passed unchanged to GetData and
+    ''' to every saved row.
+    ''' </summary>
+    Private FormType As String
+    Private FYear As Integer
+    Private CapStructBLL As W23ACBLL.CapitalStructure_BLL
+    ''' <summary>
+    ''' Non-null only between the GetData call and the end of FillCapStructData; the fill helpers do
+    ''' nothing while it is Nothing.
+    ''' </summary>
+    Private dsCapStruct As System.Data.DataSet
+
+    Public Sub SendOption(ByVal frmtype As String)
+        WinFormUtil.Translator(Me)
+        ResX_Forms.ApplyResource(Me.Name, Me)
+        ' 2 is FormWindowState.Maximized.
+        Me.WindowState = 2
+        FormType = frmtype
+        ' Takes the year from MainFYear as it is at this call, so a later change to MainFYear does
+        ' not affect this form.
+        FYear = MainFYear
+    End Sub
+    ''' <summary>
+    ''' Runs on form load, on every key press, and as the worker's DoWork.
+    ''' </summary>
+    Private Sub frm_CapitalStructure_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyDown, MyBase.Load, bkw_filldata.DoWork
+        Me.WindowState = 2
+        ' RunWorkerAsync throws InvalidOperationException when the worker is already running, so
+        ' this check allows at most one run at a time. When this method runs as DoWork, IsBusy is
+        ' already true, so it starts nothing.
+        If Not bkw_filldata.IsBusy Then
+            bkw_filldata.RunWorkerAsync()
+        End If
+    End Sub
+    Private Sub FillCapStructData() Handles btn_Refresh.Click
+        WaitForm = New frm_wait
+        WaitForm.Show()
+        ' Lets the wait form paint before GetData blocks the UI thread.
+        Application.DoEvents()
+        CapStructBLL = New W23ACBLL.CapitalStructure_BLL
+        dsCapStruct = CapStructBLL.GetData(FYear, MainUserId, FormType)
+        ' The BLL instance is dropped here, so AddFinalCapCapital needs CapStructBLL to be
+        ' assigned again before it runs.
+        CapStructBLL = Nothing
+        SetFieldValues()
+
+        ' Each box's Tag must hold an element name when this runs. A box with no matching row
+        ' keeps its current text and Tag.
+        FillMainOrSub2Value(txt_CapStructPaidupCapNP.Tag.ToString, txt_CapStructPaidupCapNP)
+        FillMainOrSub2Value(txt_CapStructAuthoriseCapital.Tag.ToString, txt_CapStructAuthoriseCapital)
+        FillMainOrSub2Value(txt_CapStructPaidupCapital.Tag.ToString, txt_CapStructPaidupCapital)
+        FillMainOrSub2Value(txt_CapStructBondLoanCapital.Tag.ToString, txt_CapStructBondLoanCapital)
+        FillMainOrSub2Value(txt_CapitalLside.Tag.ToString, txt_CapitalLside)
+        FillMainOrSub2Value(txt_CapStructPreferredShareCap.Tag.ToString, txt_CapStructPreferredShareCap)
+        FillMainOrSub2Value(txt_CapStructCommonShareCap.Tag.ToString, txt_CapStructCommonShareCap)
+        FillMainOrSub2Value(txt_CapStructOtherCapital.Tag.ToString, txt_CapStructOtherCapital)
+        FillMainOrSub2Value(txt_LongtermBorLside.Tag.ToString, txt_LongtermBorLside)
+        FillMainOrSub2Value(txt_CapStructOtherNonCTL.Tag.ToString, txt_CapStructOtherNonCTL)
+        FillMainOrSub2Value(txt_CapStructOtherSubCTL.Tag.ToString, txt_CapStructOtherSubCTL)
+        FillMainOrSub2Value(txt_CapStructTaxBenefitCTL.Tag.ToString, txt_CapStructTaxBenefitCTL)
+        FillMainOrSub2Value(txt_CapStructOCICTL.Tag.ToString, txt_CapStructOCICTL)
+        FillMainOrSub2Value(txt_CapStructAccumCTL.Tag.ToString, txt_CapStructAccumCTL)
+        FillMainOrSub2Value(txt_CapStructAmoutBGRCTL.Tag.ToString, txt_CapStructAmoutBGRCTL)
+        FillMainOrSub2Value(txt_CapStructFundCTL.Tag.ToString, txt_CapStructFundCTL)
+        FillMainOrSub2Value(txt_CapStructSurplusNDivd.Tag.ToString, txt_CapStructSurplusNDivd)
+        FillMainOrSub2Value(txt_CapStructRetainCreatEstate.Tag.ToString, txt_CapStructRetainCreatEstate)
+        FillMainOrSub2Value(txt_CapStructTemporaryAccountCTL.Tag.ToString, txt_CapStructTemporaryAccountCTL)
+        FillMainOrSub2Value(txt_CapStructOWcTLSIC.Tag.ToString, txt_CapStructOWcTLSIC)
+        FillMainOrSub2Value(txt_BookOpenItemsCTL.Tag.ToString, txt_BookOpenItemsCTL)
+        FillMainOrSub2Value(txt_BookAbiotoNonCTL.Tag.ToString, txt_BookAbiotoNonCTL)
+        FillMainOrSub2Value(txt_BookAbiotoSubtoCTL.Tag.ToString, txt_BookAbiotoSubtoCTL)
+        FillMainOrSub2Value(txt_BookAbiotoTaxBRFCTL.Tag.ToString, txt_BookAbiotoTaxBRFCTL)
+        FillMainOrSub2Value(txt_BookAbiotoEtoOCICTL.Tag.ToString, txt_BookAbiotoEtoOCICTL)
+        FillMainOrSub2Value(txt_BookAbiotoAetoCTL.Tag.ToString, txt_BookAbiotoAetoCTL)
+        FillMainOrSub2Value(txt_BookAbiotoAtoEBATCTL.Tag.ToString, txt_BookAbiotoAtoEBATCTL)
+        FillMainOrSub2Value(txt_BookAbiotoAFPSWEBTCTL.Tag.ToString, txt_BookAbiotoAFPSWEBTCTL)
+        FillMainOrSub2Value(txt_BookAbiotoAtoSETSICCTL.Tag.ToString, txt_BookAbiotoAtoSETSICCTL)
+        FillMainOrSub2Value(txt_CapitalLside.Tag.ToString, txt_CapitalLside)
+        FillMainOrSub2Value(txt_CapStruct_NumRatioShareIssued.Tag.ToString, txt_CapStruct_NumRatioShareIssued)
+        FillMainOrSub2Value(txt_CapStruct_AsValSharesOptionConverts.Tag.ToString, txt_CapStruct_AsValSharesOptionConverts)
+        FillMainOrSub2Value(txt_PaidupCapPSN.Tag.ToString, txt_PaidupCapPSN)
+        FillMainOrSub2Value(txt_PaidupNominalAmtPerPS.Tag.ToString, txt_PaidupNominalAmtPerPS)
+        FillMainOrSub2Value(txt_PaidupCapPSV.Tag.ToString, txt_PaidupCapPSV)
+        FillMainOrSub2Value(txt_NonConvDebNum.Tag.ToString, txt_NonConvDebNum)
+        FillMainOrSub2Value(txt_DevntrNominalAmtPerNCDeb.Tag.ToString, txt_DevntrNominalAmtPerNCDeb)
+        FillMainOrSub2Value(txt_NonConvDebVal.Tag.ToString, txt_NonConvDebVal)
+        FillMainOrSub2Value(txt_PartlyConvDebNum.Tag.ToString, txt_PartlyConvDebNum)
+        FillMainOrSub2Value(txt_DevntrNominalAmtPerPCDeb.Tag.ToString, txt_DevntrNominalAmtPerPCDeb)
+        FillMainOrSub2Value(txt_PartlyConvDebVal.Tag.ToString, txt_PartlyConvDebVal)
+        FillMainOrSub2Value(txt_FullyConvDebNum.Tag.ToString, txt_FullyConvDebNum)
+        FillMainOrSub2Value(txt_DevntrNominalAmtPerFCDeb.Tag.ToString, txt_DevntrNominalAmtPerFCDeb)
+        FillMainOrSub2Value(txt_FullyConvDebVal.Tag.ToString, txt_FullyConvDebVal)
+
+        ' The DoEvents calls let the close and dispose take effect on screen before the method
+        ' continues.
+        WaitForm.Close()
+        Application.DoEvents()
+        WaitForm.Dispose()
+        Application.DoEvents()
+        ' Dropping the DataSet makes later calls to SetFieldValues or FillMainOrSub2Value, such as
+        ' a btn_EntityName click, leave the fields unchanged.
+        dsCapStruct = Nothing
+    End Sub
+    Private Sub SetFieldValues() Handles btn_EntityName.Click
+        ' Every level is checked, so a missing dataset, table or row leaves txt_EntName untouched.
+        ' When the table has rows, only row 0 is used.
+        If dsCapStruct IsNot Nothing Then
+            If dsCapStruct.Tables(TableName.UserEntData) IsNot Nothing Then
+                If dsCapStruct.Tables(TableName.UserEntData).Rows.Count > 0 Then
+                    txt_EntName.Text = CStr(ResX_Forms.ApplyResource(dsCapStruct.Tables(TableName.UserEntData).Rows(0)(FieldName.Name), TableName.UserEntData))
+                End If
+            End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' The amount comes from the first CapStruct row whose ElementName equals elName exactly. Any
+    ''' further rows with the same name are ignored.
+    ''' </summary>
+    Private Sub FillMainOrSub2Value(ByVal elName As String, ByVal box As System.Windows.Forms.TextBox)
+        Dim amtVal As Double = 0.0
+        If dsCapStruct IsNot Nothing Then
+            If dsCapStruct.Tables(TableName.CapStruct) IsNot Nothing Then
+                If dsCapStruct.Tables(TableName.CapStruct).Rows.Count > 0 Then
+                    ' The column name is bracketed and elName is quoted, so the filter compares
+                    ' strings.
+                    Dim dr As DataRow() = dsCapStruct.Tables(TableName.CapStruct).Select("[" & FieldName.ElementName & "] = '" & elName & "' ")
+                    If dr.Length > 0 Then
+                        ' The value returned by ApplyResource must convert to Double, or CDbl
+                        ' throws InvalidCastException.
+                        amtVal = CDbl(ResX_Forms.ApplyResource(dr(0)(FieldName.Amount), TableName.CapStruct))
+                        ' The trailing 0 forces at least one digit, and there are no decimals. For
+                        ' example, 1234567.4 shows as "1,234,567" under comma grouping, and 0
+                        ' shows as "0".
+                        box.Text = amtVal.ToString("#,###0")
+                        ' From here on, the Tag holds the row Id in place of the element name.
+                        box.Tag = ResX_Forms.ApplyResource(dr(0)(FieldName.Id), Fields.Id)
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Each call overwrites all five properties of the one Data_CapStruct object before
+    ''' AddCapStructList, so each box is staged separately.
+    ''' </summary>
+    Private Sub AddFinalCapCapital(ByVal elName As String, ByVal box As System.Windows.Forms.TextBox)
+        ' CInt needs a numeric Tag. Only a box matched during a fill holds an Id here; one still
+        ' holding its element name cannot convert.
+        CapStructBLL.Data_CapStruct.Id = CInt(box.Tag)
+        ' The displayed text, which may include group separators, is passed through ApplyResource
+        ' and must then convert to Double.
+        CapStructBLL.Data_CapStruct.Amount = CDbl(ResX_Forms.ApplyResource(box.Text, Fields.Amount))
+        CapStructBLL.Data_CapStruct.ElementName = elName
+        CapStructBLL.Data_CapStruct.Fyear = FYear
+        CapStructBLL.Data_CapStruct.FrmType = FormType
+        CapStructBLL.AddCapStructList()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm_Form32_DtlsOfKMP
+    Inherits System.Windows.Forms.Form
+
+End Class

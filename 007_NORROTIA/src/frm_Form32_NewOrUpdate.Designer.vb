@@ -1,0 +1,188 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Form32_NewOrUpdate
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing Then
+                If Not (components Is Nothing) Then
+                    components.Dispose()
+                End If
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.btn_Close = New WebControl.WebButton
+        Me.btn_New = New WebControl.WebButton
+        Me.lvw_Form32_Data = New System.Windows.Forms.ListView
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ID = New System.Windows.Forms.ColumnHeader
+        Me.GradientPanel1 = New UIComponents.GradientPanel
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.btn_update = New System.Windows.Forms.Button
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.bkw_loaddata = New System.ComponentModel.BackgroundWorker
+        Me.GradientPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'btn_Close
+        '
+        Me.btn_Close.cuteColor1 = System.Drawing.Color.LightGray
+        Me.btn_Close.cuteColor2 = System.Drawing.Color.DarkGray
+        Me.btn_Close.cuteFont = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Regular)
+        Me.btn_Close.cuteTransParent1 = 150
+        Me.btn_Close.cuteTransParent2 = 50
+        Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
+        Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_Close.Location = New System.Drawing.Point(262, 364)
+        Me.btn_Close.Name = "btn_Close"
+        Me.btn_Close.Size = New System.Drawing.Size(125, 35)
+        Me.btn_Close.TabIndex = 8
+        Me.btn_Close.Text = "إلغاء"
+        Me.btn_Close.UseVisualStyleBackColor = True
+        '
+        'btn_New
+        '
+        Me.btn_New.cuteColor1 = System.Drawing.Color.LightGray
+        Me.btn_New.cuteColor2 = System.Drawing.Color.DarkGray
+        Me.btn_New.cuteFont = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Regular)
+        Me.btn_New.cuteTransParent1 = 150
+        Me.btn_New.cuteTransParent2 = 50
+        Me.btn_New.Image = Global.NORROTIA.My.Resources.Resources.NewDoc
+        Me.btn_New.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_New.Location = New System.Drawing.Point(131, 364)
+        Me.btn_New.Name = "btn_New"
+        Me.btn_New.Size = New System.Drawing.Size(125, 35)
+        Me.btn_New.TabIndex = 7
+        Me.btn_New.Text = "جديد"
+        Me.btn_New.UseVisualStyleBackColor = True
+        '
+        'lvw_Form32_Data
+        '
+        Me.lvw_Form32_Data.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ID})
+        Me.lvw_Form32_Data.FullRowSelect = True
+        Me.lvw_Form32_Data.Location = New System.Drawing.Point(14, 24)
+        Me.lvw_Form32_Data.MultiSelect = False
+        Me.lvw_Form32_Data.Name = "lvw_Form32_Data"
+        Me.lvw_Form32_Data.Size = New System.Drawing.Size(381, 321)
+        Me.lvw_Form32_Data.TabIndex = 4
+        Me.lvw_Form32_Data.UseCompatibleStateImageBehavior = False
+        Me.lvw_Form32_Data.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "اسم الملف"
+        Me.ColumnHeader1.Width = 200
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "التاريخ"
+        Me.ColumnHeader2.Width = 112
+        '
+        'ID
+        '
+        Me.ID.Text = ""
+        Me.ID.Width = 32
+        '
+        'GradientPanel1
+        '
+        Me.GradientPanel1.BackColor = System.Drawing.Color.Transparent
+        Me.GradientPanel1.BorderColor = System.Drawing.SystemColors.ControlDark
+        Me.GradientPanel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.GradientPanel1.Controls.Add(Me.Label7)
+        Me.GradientPanel1.Controls.Add(Me.btn_update)
+        Me.GradientPanel1.Controls.Add(Me.Label2)
+        Me.GradientPanel1.Controls.Add(Me.lvw_Form32_Data)
+        Me.GradientPanel1.Controls.Add(Me.btn_Close)
+        Me.GradientPanel1.Controls.Add(Me.btn_New)
+        Me.GradientPanel1.CornerType = UIComponents.CornerType.Box
+        Me.GradientPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GradientPanel1.Gradient.End = System.Drawing.Color.White
+        Me.GradientPanel1.Gradient.Start = System.Drawing.Color.Silver
+        Me.GradientPanel1.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GradientPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.GradientPanel1.Name = "GradientPanel1"
+        Me.GradientPanel1.Size = New System.Drawing.Size(406, 411)
+        Me.GradientPanel1.TabIndex = 9
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.Maroon
+        Me.Label7.Location = New System.Drawing.Point(15, 11)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(171, 20)
+        Me.Label7.TabIndex = 13
+        Me.Label7.Tag = ""
+        Me.Label7.Text = "قائمة القياسات المرحلة"
+        '
+        'btn_update
+        '
+        Me.btn_update.Image = Global.NORROTIA.My.Resources.Resources.EditDoc
+        Me.btn_update.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btn_update.Location = New System.Drawing.Point(14, 364)
+        Me.btn_update.Name = "btn_update"
+        Me.btn_update.Size = New System.Drawing.Size(111, 35)
+        Me.btn_update.TabIndex = 12
+        Me.btn_update.Text = "تعديل"
+        Me.btn_update.UseVisualStyleBackColor = True
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.Green
+        Me.Label2.Location = New System.Drawing.Point(312, 12)
+        Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(83, 16)
+        Me.Label2.TabIndex = 11
+        Me.Label2.Text = "اختر الفترة:"
+        '
+        'bkw_loaddata
+        '
+        Me.bkw_loaddata.WorkerSupportsCancellation = True
+        '
+        'frm_Form32_NewOrUpdate
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.ClientSize = New System.Drawing.Size(406, 411)
+        Me.Controls.Add(Me.GradientPanel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Name = "frm_Form32_NewOrUpdate"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Form32_NewOrUpdate"
+        Me.GradientPanel1.ResumeLayout(False)
+        Me.GradientPanel1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lvw_Form32_Data As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btn_New As WebControl.WebButton
+    Friend WithEvents btn_Close As WebControl.WebButton
+    Friend WithEvents ID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btn_update As System.Windows.Forms.Button
+    Friend WithEvents bkw_loaddata As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+End Class

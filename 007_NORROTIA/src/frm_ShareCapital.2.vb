@@ -1,0 +1,171 @@
+Imports System.Data.OleDb
+Imports WebControl
+Imports iTextSharp.text.pdf
+Imports W23ACBLL
+Imports W23ACEntity
+Imports Brasatia.Web.WebUtil23AC
+Imports Brasatia.Web.UserMaster
+Imports WebUtilCs
+Imports Brasatia.Web.WebUtil
+Imports W23ACBll.W23ACUtil23AC
+
+
+Partial Public Class frm_ShareCapital
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Loads a company's share capital figures for one report type and financial year, and shows
+    ''' them in ten rows of three amount boxes plus a total. sendoption must run first, because it
+    ''' stores the company code and form type that the load reads. The Show button then opens a wait
+    ''' window and runs the load on the UI thread. The load fills each row through FillRow, keyed by
+    ''' that row label's Tag, and then fills the total through FillTotal.
+    ''' </summary>
+    Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
+    Friend WithEvents lblRow10 As System.Windows.Forms.Label
+    Friend WithEvents lblRow9 As System.Windows.Forms.Label
+    Friend WithEvents lblRow8 As System.Windows.Forms.Label
+    Friend WithEvents lblRow7 As System.Windows.Forms.Label
+    Friend WithEvents lblRow6 As System.Windows.Forms.Label
+    Friend WithEvents lblRow5 As System.Windows.Forms.Label
+    Friend WithEvents lblRow4 As System.Windows.Forms.Label
+    Friend WithEvents lblRow3 As System.Windows.Forms.Label
+    Friend WithEvents lblRow2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblRow1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnShow As System.Windows.Forms.Button
+    ''' <summary>
+    ''' The text boxes are named by row and column. Each row's three boxes are passed together to
+    ''' FillRow in Col1, Col2, Col3 order.
+    ''' </summary>
+    Friend WithEvents txtRow10Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow9Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow8Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow7Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow5Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow4Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow6Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow3Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow2Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow1Col3 As WebControl.WebTextBox
+    Friend WithEvents txtRow10Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow9Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow8Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow7Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow5Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow4Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow6Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow3Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow2Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow1Col2 As WebControl.WebTextBox
+    Friend WithEvents txtRow10Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow9Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow8Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow7Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow5Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow4Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow6Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow3Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow2Col1 As WebControl.WebTextBox
+    Friend WithEvents txtRow1Col1 As WebControl.WebTextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lblHeader As System.Windows.Forms.Label
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Filled by FillTotal, keyed by lblTotal's Tag, and never by FillRow.
+    ''' </summary>
+    Friend WithEvents txtTotal As WebControl.WebTextBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+
+
+
+    ''' <summary>
+    ''' Call this before the form is shown. If it is skipped, LoadShareCapital queries with whatever
+    ''' companyCode and formType already hold.
+    ''' </summary>
+    Public Sub sendoption(ByVal FrmType As String, ByVal FrmLable As String)
+        Brasatia.Web.WebUtil23AC.SetFormProperties(Me)
+
+        ' The company code is captured once here, so a later change to the current company is not
+        ' seen until sendoption runs again.
+        companyCode = Brasatia.Web.WebUtil23AC.GetCompanyCode()
+        formType = FrmType
+        Me.lblHeader.Text = FrmLable '//// header for the form 
+    End Sub
+
+    ''' <summary>
+    ''' The load runs synchronously on the UI thread, so the window only stays responsive through
+    ''' the DoEvents calls.
+    ''' </summary>
+    Private Sub ShowShareCapital() Handles btnShow.Click
+        Me.waitForm = New frm_wait
+        Me.waitForm.Show()
+        ' Lets the wait window paint before the blocking load starts.
+        Application.DoEvents()
+
+        LoadShareCapital()
+
+        ' If LoadShareCapital throws, these lines are skipped and the wait window stays open.
+        Me.waitForm.Close()
+        Application.DoEvents()
+        Me.waitForm.Dispose()
+        Application.DoEvents()
+
+    End Sub
+
+    Private Sub LoadShareCapital()
+
+        ' A new BLL object is made for each load, and its reference is dropped right after
+        ' GetData.
+        shareCapitalBll = New ShareCapitaldetail_BLL
+        ' The financial year comes from the shared utility at load time, not from sendoption.
+        dsShareCapital = shareCapitalBll.GetData(companyCode, formType, Brasatia.Web.WebUtil23AC.FinancialYear)
+        shareCapitalBll = Nothing
+
+
+        If Not dsShareCapital Is Nothing Then
+            ' DataTableCollection returns Nothing for an unknown table name, so a result without
+            ' the sjpb table skips the rows.
+            If Not dsShareCapital.Tables(Brasatia.Web.WebUtil23AC.sjpb) Is Nothing Then
+
+                ' The ten rows are filled only when the row count is strictly greater than sjqm.
+                ' Otherwise the boxes keep their earlier values.
+                If dsShareCapital.Tables(Brasatia.Web.WebUtil23AC.sjpb).Rows.Count > Brasatia.Web.WebUtil23AC.sjqm Then
+                    ' Every row label must carry a Tag, because Tag.ToString throws on Nothing.
+                    Me.FillRow(Me.lblRow1.Tag.ToString, Me.txtRow1Col1, Me.txtRow1Col2, Me.txtRow1Col3)
+                    Me.FillRow(Me.lblRow2.Tag.ToString, Me.txtRow2Col1, Me.txtRow2Col2, Me.txtRow2Col3)
+                    Me.FillRow(Me.lblRow3.Tag.ToString, Me.txtRow3Col1, Me.txtRow3Col2, Me.txtRow3Col3)
+                    '23october2012
+                    Me.FillRow(Me.lblRow4.Tag.ToString, Me.txtRow4Col1, Me.txtRow4Col2, Me.txtRow4Col3)
+                    Me.FillRow(Me.lblRow5.Tag.ToString, Me.txtRow5Col1, Me.txtRow5Col2, Me.txtRow5Col3)
+                    Me.FillRow(Me.lblRow6.Tag.ToString, Me.txtRow6Col1, Me.txtRow6Col2, Me.txtRow6Col3)
+
+                    '//// end
+                    Me.FillRow(Me.lblRow7.Tag.ToString, Me.txtRow7Col1, Me.txtRow7Col2, Me.txtRow7Col3)
+
+                    Me.FillRow(Me.lblRow8.Tag.ToString, Me.txtRow8Col1, Me.txtRow8Col2, Me.txtRow8Col3)
+                    Me.FillRow(Me.lblRow9.Tag.ToString, Me.txtRow9Col1, Me.txtRow9Col2, Me.txtRow9Col3)
+                    Me.FillRow(Me.lblRow10.Tag.ToString, Me.txtRow10Col1, Me.txtRow10Col2, Me.txtRow10Col3)
+                End If
+            End If
+            ' This runs whenever a dataset came back, even if the table was missing or the row
+            ' check failed.
+            Me.FillTotal(Me.lblTotal.Tag.ToString, Me.txtTotal)
+        End If
+        ' Clearing the dataset makes every click fetch fresh data.
+        dsShareCapital = Nothing
+
+    End Sub
+
+
+End Class

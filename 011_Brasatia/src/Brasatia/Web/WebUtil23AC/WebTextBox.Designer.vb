@@ -1,0 +1,22 @@
+Namespace Brasatia.Web.WebUtil23AC
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class WebTextBox
+    Inherits System.Windows.Forms.TextBox
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+    End Sub
+
+End Class
+End Namespace
