@@ -7,7 +7,7 @@ Imports BrasatiaException
 ''' the object from BrasatiaException.getObject, and the method returns False, zero, an empty
 ''' DataSet or Nothing.
 ''' </summary>
-Public Class ConClass
+Partial Public Class ConClass
 
 #Region "Private Varibale"
     'Connection Object

@@ -10,7 +10,7 @@ Imports W23ACEntity
 ''' per-instance state.
 ''' </summary>
 <Serializable()>
-Public Class DatabaseSetup
+Partial Public Class DatabaseSetup
 
     Public Shared DBOrganisation As String = "DataBase/Organisation.mdb"
     Public Shared DBComp As String = "DataBase/CompositionLayer.mdb"

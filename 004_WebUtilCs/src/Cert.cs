@@ -103,7 +103,8 @@ namespace WebUtilCs
             String alias = null;
             // Parses the file with the password as characters; a wrong password or an unreadable
             // file makes the constructor throw.
-            Pkcs12Store pk12 = new Pkcs12Store(new FileStream(Path, FileMode.Open, FileAccess.Read), certPassword.ToCharArray());
+            Pkcs12Store pk12 = new Pkcs12StoreBuilder().Build();
+            pk12.Load(new FileStream(Path, FileMode.Open, FileAccess.Read), certPassword.ToCharArray());
             
             // first search for the private key
             IEnumerable al = pk12.Aliases;

@@ -134,7 +134,9 @@ namespace WebUtilCs
             // '\0' keeps the reader's PDF version, null keeps the pending output in memory instead
             // of a temp file, and true writes an incremental update so existing content and
             // earlier signatures are not rewritten.
-            PdfStamper stp = PdfStamper.CreateSignature(reader, new FileStream(Webinputfile, FileMode.Create, FileAccess.Write), '\0', null, true);
+            // iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+            Stream signedout = new FileStream(Webinputfile, FileMode.Create, FileAccess.Write);
+            PdfStamper stp = PdfStamper.CreateSignature(reader, signedout, '\0', null, true);
             // Replaces the Info dictionary and XMP stream from pdfmetadata, so pdfmetadata must be
             // non-null.
             stp.MoreInfo = pdfmetadata.getMetaData();
@@ -143,7 +145,7 @@ namespace WebUtilCs
             PdfSignatureAppearance sap = stp.SignatureAppearance;
             // Uses the Cert's key and chain with the WINCER_SIGNED filter; null passes no
             // revocation lists.
-            sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WINCER_SIGNED);
+            sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WincerSigned);
             sap.Reason = WebSignatureReason;
             sap.Contact = WebSignatureContact;
             sap.Location = WebSignatureLocation;
@@ -156,6 +158,7 @@ namespace WebUtilCs
             // Closing the stamper computes and writes the signature, so it must happen before the
             // reader it draws from is closed.
             stp.Close();
+            signedout.Close();
             reader.Close();
 
             reader = null;
@@ -206,12 +209,14 @@ namespace WebUtilCs
 				// and 0 pass the check.
 				if (reader.NumberOfPages >= WebPageNo)
 				{
-					PdfStamper stp = PdfStamper.CreateSignature(reader, new FileStream(Webpdfsrc, FileMode.Create, FileAccess.Write), '\0', null, true);
+					// iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+					Stream signedout = new FileStream(Webpdfsrc, FileMode.Create, FileAccess.Write);
+					PdfStamper stp = PdfStamper.CreateSignature(reader, signedout, '\0', null, true);
 					stp.MoreInfo = pdfmetadata.getMetaData();
 					stp.XmpMetadata = pdfmetadata.getStreamedMetaData();
 
 					PdfSignatureAppearance sap = stp.SignatureAppearance;
-					sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WINCER_SIGNED);
+					sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WincerSigned);
 					sap.Reason = WebSignatureReason;
 					sap.Contact = WebSigContact;
 					sap.Location = WebSigLocation;
@@ -229,6 +234,7 @@ namespace WebUtilCs
 						sap.SetVisibleSignature(new iTextSharp.text.Rectangle(Webllx, Weblly, Weburx, Webury), WebPageNo, null);						
 					}
 					stp.Close();
+					signedout.Close();
 					reader.Close();
 
 					reader = null;
@@ -331,12 +337,14 @@ namespace WebUtilCs
                     GC.Collect();
                     reader = new PdfReader(Weboutfile);
                 }
-                PdfStamper stp = PdfStamper.CreateSignature(reader, new FileStream(Webinputfile, FileMode.Create, FileAccess.Write), '\0', null, true);
+                // iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+                Stream signedout = new FileStream(Webinputfile, FileMode.Create, FileAccess.Write);
+                PdfStamper stp = PdfStamper.CreateSignature(reader, signedout, '\0', null, true);
                 stp.MoreInfo = pdfmetadata.getMetaData();
                 stp.XmpMetadata = pdfmetadata.getStreamedMetaData();
 
                 PdfSignatureAppearance sap = stp.SignatureAppearance;
-                sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WINCER_SIGNED);
+                sap.SetCrypto(pdfcert.Akp, pdfcert.Chain, null, PdfSignatureAppearance.WincerSigned);
                 sap.Reason = WebSignatureReason;
                 sap.Contact = WebSignatureContact;
                 sap.Location = WebSignatureLocation;
@@ -353,7 +361,11 @@ namespace WebUtilCs
                 // The stamper is closed before its reader, for the same reason as in the other
                 // Sign.
                 stp.Close();
+                signedout.Close();
                 reader.Close();
+                // The signature went into the input file, as in each -2 pass; like the -2 branch,
+                // the signed file is then copied to the output.
+                File.Copy(Webinputfile, Weboutfile, true);
 
                 reader = null;
                 stp = null;

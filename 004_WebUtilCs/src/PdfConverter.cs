@@ -32,7 +32,9 @@ namespace WebUtilCs {
         /// <param name="excelFileIn"></param>
         /// <param name="pdfFileOut"></param>
         public static void ConvertExcelToPdf(string excelFileIn, string pdfFileOut) {
-            Microsoft.Office.Interop.Excel.Application excelApplication = (Microsoft.Office.Interop.Excel.Application)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("00024500-0000-0000-C000-000000000046")));
+            // Created with new rather than from Excel's CLSID: the interop class stands for that CLSID,
+            // and where there is no COM (Mono) the CLSID route aborts the process.
+            Microsoft.Office.Interop.Excel.Application excelApplication = new Microsoft.Office.Interop.Excel.Application();
             try
             {
                 // Hidden, with screen updating and alerts off, so no window or prompt appears
@@ -74,7 +76,8 @@ namespace WebUtilCs {
         public static void ConvertWordToPdf(string excelFileIn, string pdfFileOut)
         {
             // The parameter named excelFileIn receives the Word input file here.
-            Microsoft.Office.Interop.Word.Application wordApp = (Microsoft.Office.Interop.Word.Application)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("000209FF-0000-0000-C000-000000000046")));
+            // Created with new rather than from Word's CLSID, as for Excel above.
+            Microsoft.Office.Interop.Word.Application wordApp = new Microsoft.Office.Interop.Word.Application();
             try
             {
                 wordApp.Visible = false;

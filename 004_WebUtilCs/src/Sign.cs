@@ -96,7 +96,9 @@ namespace WebUtilCs
                 rd_pdf = new PdfReader(Webdest);                
             }
             
-            PdfStamper st_pdf = PdfStamper.CreateSignature(rd_pdf, new FileStream(Websrc , FileMode.Open, FileAccess.ReadWrite), '\0',null,true);
+            // iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+            Stream signedout = new FileStream(Websrc , FileMode.Open, FileAccess.ReadWrite);
+            PdfStamper st_pdf = PdfStamper.CreateSignature(rd_pdf, signedout, '\0',null,true);
             
 
             PdfSignatureAppearance sa = st_pdf.SignatureAppearance;
@@ -107,9 +109,9 @@ namespace WebUtilCs
             sa.Location = Location;
             sa.Acro6Layers = false;
 
-            PdfSignature dic = new PdfSignature(PdfName.ADOBE_PPKMS, PdfName.ADBE_PKCS7_SHA1);
+            PdfSignature dic = new PdfSignature(PdfName.AdobePpkms, PdfName.AdbePkcs7Sha1);
             dic.Date = new PdfDate(sa.SignDate);
-            dic.Name = PdfPKCS7.GetSubjectFields(certs[0]).GetField("CN");
+            dic.Name = PdfPkcs7.GetSubjectFields(certs[0]).GetField("CN");
 
             if (sa.Reason != null)
                 dic.Reason = sa.Reason;
@@ -121,8 +123,8 @@ namespace WebUtilCs
             sa.CryptoDictionary = dic;
             int csize = 4000;
 
-            Dictionary<PdfName, int> exc = new Dictionary<PdfName, int>();
-            exc[PdfName.CONTENTS] = (int)(csize * 2 + 2);
+            System.util.INullValueDictionary<PdfName, int> exc = new System.util.NullValueDictionary<PdfName, int>();
+            exc[PdfName.Contents] = (int)(csize * 2 + 2);
             sa.PreClose(exc);
 
             HashAlgorithm sha1 = new SHA1CryptoServiceProvider();
@@ -142,8 +144,9 @@ namespace WebUtilCs
             Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
 
             PdfDictionary dic2 = new PdfDictionary();
-            dic2.Put(PdfName.CONTENTS, new PdfString(paddedSig).SetHexWriting(true));
+            dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));
             sa.Close(dic2);
+            signedout.Close();
 
             rd_pdf = null;
             st_pdf = null;
@@ -188,7 +191,9 @@ namespace WebUtilCs
 
                 if (rd_pdf.NumberOfPages >= WebPageNo)
                 {
-                    PdfStamper st_pdf = PdfStamper.CreateSignature(rd_pdf, new FileStream(Websrc, FileMode.Open, FileAccess.ReadWrite), '\0', null, true);
+                    // iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+                    Stream signedout = new FileStream(Websrc, FileMode.Open, FileAccess.ReadWrite);
+                    PdfStamper st_pdf = PdfStamper.CreateSignature(rd_pdf, signedout, '\0', null, true);
 
 
                     PdfSignatureAppearance sa = st_pdf.SignatureAppearance;
@@ -202,9 +207,9 @@ namespace WebUtilCs
                     sa.Reason = Reason;
                     sa.Location = Location;
 
-                    PdfSignature dic = new PdfSignature(PdfName.ADOBE_PPKMS, PdfName.ADBE_PKCS7_SHA1);
+                    PdfSignature dic = new PdfSignature(PdfName.AdobePpkms, PdfName.AdbePkcs7Sha1);
                     dic.Date = new PdfDate(sa.SignDate);
-                    dic.Name = PdfPKCS7.GetSubjectFields(certs[0]).GetField("CN");
+                    dic.Name = PdfPkcs7.GetSubjectFields(certs[0]).GetField("CN");
 
                     if (sa.Reason != null)
                         dic.Reason = sa.Reason;
@@ -216,8 +221,8 @@ namespace WebUtilCs
                     sa.CryptoDictionary = dic;
                     int csize = 4000;
 
-                    Dictionary<PdfName, int> exc = new Dictionary<PdfName, int>();
-                    exc[PdfName.CONTENTS] = (int)(csize * 2 + 2);
+                    System.util.INullValueDictionary<PdfName, int> exc = new System.util.NullValueDictionary<PdfName, int>();
+                    exc[PdfName.Contents] = (int)(csize * 2 + 2);
                     sa.PreClose(exc);
 
                     HashAlgorithm sha1 = new SHA1CryptoServiceProvider();
@@ -237,8 +242,9 @@ namespace WebUtilCs
                     Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
 
                     PdfDictionary dic2 = new PdfDictionary();
-                    dic2.Put(PdfName.CONTENTS, new PdfString(paddedSig).SetHexWriting(true));
+                    dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));
                     sa.Close(dic2);
+                    signedout.Close();
 
                     rd_pdf = null;
                     st_pdf = null;
@@ -341,9 +347,9 @@ namespace WebUtilCs
                 sa.Reason = Reason;
                 sa.Location = Location;
 
-                PdfSignature dic = new PdfSignature(PdfName.ADOBE_PPKMS, PdfName.ADBE_PKCS7_SHA1);
+                PdfSignature dic = new PdfSignature(PdfName.AdobePpkms, PdfName.AdbePkcs7Sha1);
                 dic.Date = new PdfDate(sa.SignDate);
-                dic.Name = PdfPKCS7.GetSubjectFields(certs[0]).GetField("CN");
+                dic.Name = PdfPkcs7.GetSubjectFields(certs[0]).GetField("CN");
 
                 if (sa.Reason != null)
                     dic.Reason = sa.Reason;
@@ -355,8 +361,8 @@ namespace WebUtilCs
                 sa.CryptoDictionary = dic;
                 int csize = 4000;
 
-                Dictionary<PdfName, int> exc = new Dictionary<PdfName, int>();
-                exc[PdfName.CONTENTS] = (int)(csize * 2 + 2);
+                System.util.INullValueDictionary<PdfName, int> exc = new System.util.NullValueDictionary<PdfName, int>();
+                exc[PdfName.Contents] = (int)(csize * 2 + 2);
                 sa.PreClose(exc);
 
                 HashAlgorithm sha1 = new SHA1CryptoServiceProvider();
@@ -375,9 +381,11 @@ namespace WebUtilCs
                 Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
 
                 PdfDictionary dic2 = new PdfDictionary();
-                dic2.Put(PdfName.CONTENTS, new PdfString(paddedSig).SetHexWriting(true));
+                dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));
                 
                 sa.Close(dic2);
+                // iTextSharp.LGPLv2.Core leaves this stream open after a signature, so it is closed here.
+                Input.Close();
 
                 rd_pdf = null;
                 Input = null;

@@ -41,7 +41,7 @@ Public Class Form1
     Private boolExcelTemplet As Boolean = False
     Private IsClosed As Boolean = False
     Private IsMove As Boolean = False
-    Private DownLoadPath As String = "http://liveupdate.vendor.example/LiveUpdate/MCAOnline/"
+    Private DownLoadPath As String = My.Settings.DownLoadPath
     Private DestiPath As String = Application.StartupPath + "\23ACTemp\"
     Private TopItem As ListViewItem
     Private _iContentLength As Long = 0
@@ -149,7 +149,7 @@ Public Class Form1
         For Each ent In WebFile
 
             Dim S As Stream = WebFile.GetInputStream(ent)
-            Dim F As FileStream = File.OpenWrite(InstallDir & "\" & ent.Name().ToString())
+            Dim F As FileStream = File.Create(InstallDir & "\" & ent.Name().ToString())
 
             Dim rc As Integer
             Do
@@ -339,9 +339,9 @@ Public Class Form1
             nodelist = doc.GetElementsByTagName("CAXBRL")
             tpath = nodelist(0).InnerText.Trim()
             If tpath.ToLower() = "Client".ToLower() Then
-                Shell(Application.StartupPath + "\NORROTIA.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "NORROTIA.exe"), AppWinStyle.MinimizedFocus, False)
             ElseIf tpath.ToLower() = "Server".ToLower() Then
-                Shell(Application.StartupPath + "\WMCASRV.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "WMCASRV.exe"), AppWinStyle.MinimizedFocus, False)
             End If
             e.Cancel = False
             Try
@@ -1033,9 +1033,9 @@ Public Class Form1
             nodelist1 = doc1.GetElementsByTagName("CAXBRL")
             typ1 = nodelist1(0).InnerText.Trim()
             If typ1.ToLower() = "Client".ToLower() Then
-                Shell(Application.StartupPath + "\NORROTIA.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "NORROTIA.exe"), AppWinStyle.MinimizedFocus, False)
             ElseIf typ1.ToLower() = "Server".ToLower() Then
-                Shell(Application.StartupPath + "\WMCASRV.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "WMCASRV.exe"), AppWinStyle.MinimizedFocus, False)
             End If
         Catch ex As Exception
         End Try
@@ -1320,10 +1320,10 @@ Public Class Form1
         Try
 
             If tpath.ToLower() = "Client".ToLower() Then
-                Shell(Application.StartupPath + "\NORROTIA.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "NORROTIA.exe"), AppWinStyle.MinimizedFocus, False)
 
             ElseIf tpath.ToLower() = "Server".ToLower() Then
-                Shell(Application.StartupPath + "\WMCASRV.exe", AppWinStyle.MinimizedFocus, False)
+                Shell(IO.Path.Combine(Application.StartupPath, "WMCASRV.exe"), AppWinStyle.MinimizedFocus, False)
             End If
 
 

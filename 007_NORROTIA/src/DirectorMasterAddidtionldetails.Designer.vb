@@ -1443,5 +1443,35 @@ Partial Class DirectorMasterAddidtionldetails
         Me.GrpChkStatusMailID.PerformLayout()
         Me.ResumeLayout(LayoutValues.IntAt(462424) <> 0)
         Me.PerformLayout()
+        Me.btnLastSAVE = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLastSAVE)
+        Me.cmbCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCountry)
+        Me.cmbDirectorName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDirectorName)
+        Me.btnClear = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnClear)
+        Me.CheckBox4 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox4)
+        Me.btnGenerate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnGenerate)
+        Me.CheckBox2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox2)
+        Me.CheckBox10 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox10)
+        Me.btnXMLGSTR3B = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnXMLGSTR3B)
+        Me.BtnGenerateXml = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnGenerateXml)
     End Sub
+    Friend WithEvents btnLastSAVE As System.Windows.Forms.Button
+    Friend WithEvents cmbCountry As WebControl.WebCombo
+    Friend WithEvents cmbDirectorName As WebControl.WebCombo
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents CheckBox4 As WebControl.WebCheckBox
+    Friend WithEvents btnGenerate As System.Windows.Forms.Button
+    Friend WithEvents CheckBox2 As WebControl.WebCheckBox
+    Friend WithEvents CheckBox10 As WebControl.WebCheckBox
+    Friend WithEvents btnXMLGSTR3B As System.Windows.Forms.Button
+    Friend WithEvents BtnGenerateXml As System.Windows.Forms.Button
 End Class

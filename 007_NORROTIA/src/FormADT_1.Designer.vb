@@ -1219,8 +1219,51 @@ Partial Class FormADT_1
         Me.grpOption1.ResumeLayout(False)
         Me.grpOption1.PerformLayout()
         Me.cmsGrid.ResumeLayout(False)
+        Me.IncarcareDate = New System.ComponentModel.BackgroundWorker()
+        Me.adt1_cmdInsert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.adt1_cmdInsert)
+        Me.adt1_dg1_DataGridView = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.adt1_dg1_DataGridView)
+        Me.adt1_cmdCancel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.adt1_cmdCancel)
+        Me.BtnDelete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnDelete)
+        Me.GNM1 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.GNM1)
+        Me.tlb_windows = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.tlb_windows)
+        Me.TextBox25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox25)
+        Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker1)
+        Me.CheckBox17 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox17)
+        Me.Btn_Checklist = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_Checklist)
+        Me.Toolstripbtn_Version = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Toolstripbtn_Version)
+        Me.bgwWorker = New System.ComponentModel.BackgroundWorker()
+        Me.txtUnitsInvolved = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtUnitsInvolved)
+        Me.dgvCustomers = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvCustomers)
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents IncarcareDate As System.ComponentModel.BackgroundWorker
+    Friend WithEvents adt1_cmdInsert As System.Windows.Forms.Button
+    Friend WithEvents adt1_dg1_DataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents adt1_cmdCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents GNM1 As System.Windows.Forms.DataGridView
+    Friend WithEvents tlb_windows As System.Windows.Forms.Button
+    Friend WithEvents TextBox25 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents Btn_Checklist As System.Windows.Forms.Button
+    Friend WithEvents Toolstripbtn_Version As System.Windows.Forms.Button
+    Friend WithEvents bgwWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents txtUnitsInvolved As WebControl.WebTextBox
+    Friend WithEvents dgvCustomers As System.Windows.Forms.DataGridView
 End Class

@@ -1563,10 +1563,54 @@ Partial Class FormINC29Capitalstruct
         ' The form is resumed last, after all three group boxes have laid out their children. The
         ' form then arranges its direct children and applies auto-scaling with every group box
         ' already settled.
+        Me.bgwnum1 = New System.ComponentModel.BackgroundWorker()
+        Me.ButtonSimpan = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButtonSimpan)
+        Me.txtBanyaknyaSahamBermodal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBanyaknyaSahamBermodal)
+        Me.TextJumlahNominalPerLembarSaham = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextJumlahNominalPerLembarSaham)
+        Me.Textpenuhi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Textpenuhi)
+        Me.TextModalditempatkulturKola = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalditempatkulturKola)
+        Me.Textpenyertaanlainnya = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Textpenyertaanlainnya)
+        Me.TextModalDisetorModaldiluarSahamModal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetorModaldiluarSahamModal)
+        Me.TextModalDisetorModalDitempatkanSahamBermodal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetorModalDitempatkanSahamBermodal)
+        Me.TextModalDisetordaridepositototal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetordaridepositototal)
+        Me.TextModalDisetorBanyaknyaSahamBermodal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetorBanyaknyaSahamBermodal)
+        Me.TextModalDisetorJumlahNominalLembarSaham = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetorJumlahNominalLembarSaham)
+        Me.TextModalDisetorpenuhi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetorpenuhi)
+        Me.TextModalDisetordarideposito = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetordarideposito)
+        Me.TextModalDisetordaritabungan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModalDisetordaritabungan)
         Me.ResumeLayout(False)
         ' This final PerformLayout runs the form's single layout pass with every control parented,
         ' sized and ordered. It ends the suspension opened before the first Controls.Add.
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents bgwnum1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ButtonSimpan As System.Windows.Forms.Button
+    Friend WithEvents txtBanyaknyaSahamBermodal As WebControl.WebTextBox
+    Friend WithEvents TextJumlahNominalPerLembarSaham As WebControl.WebTextBox
+    Friend WithEvents Textpenuhi As WebControl.WebTextBox
+    Friend WithEvents TextModalditempatkulturKola As WebControl.WebTextBox
+    Friend WithEvents Textpenyertaanlainnya As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetorModaldiluarSahamModal As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetorModalDitempatkanSahamBermodal As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetordaridepositototal As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetorBanyaknyaSahamBermodal As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetorJumlahNominalLembarSaham As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetorpenuhi As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetordarideposito As WebControl.WebTextBox
+    Friend WithEvents TextModalDisetordaritabungan As WebControl.WebTextBox
 End Class

@@ -7,7 +7,6 @@ Partial Public Class FrmNonIndividual
     ''' delete succeeds.
     ''' </summary>
     Dim ObjFormNoIN As W23ACBLL.FormNoINC_BLL
-    Dim objBrasatiaException As BrasatiaException.BrasatiaException
     ''' <summary>
     ''' ModForm, ModGeneral and ModPSC are all reset to 0 by ClearAllfields whenever the entry
     ''' fields are cleared.

@@ -1499,7 +1499,55 @@ Partial Class Frm_AuditorMaster
         Me.Grp_Tele.ResumeLayout(False)
         Me.Grp_Tele.PerformLayout()
         Me.cms_Search.ResumeLayout(False)
+        Me.lstvauditorlist = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lstvauditorlist)
+        Me.btnclosebrnch = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnclosebrnch)
+        Me.btntickauditc = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.btntickauditc)
+        Me.cbocountry2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cbocountry2)
+        Me.cbocountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbocountry)
+        Me.btnEdit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnEdit)
+        Me.DeleteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStrip1.Items.Add(Me.DeleteToolStripMenuItem)
+        Me.TextBox1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox1)
+        Me.cmd_Delete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmd_Delete)
+        Me.txtSearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSearch)
+        Me.cmdClear = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdClear)
+        Me.rdoInd = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoInd)
+        Me.rdoCa = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoCa)
+        Me.cmdAuditor = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdAuditor)
+        Me.cmdWatch = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdWatch)
+        Me.cboA10 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboA10)
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents lstvauditorlist As WebControl.WebTextBox
+    Friend WithEvents btnclosebrnch As System.Windows.Forms.Button
+    Friend WithEvents btntickauditc As System.Windows.Forms.Panel
+    Friend WithEvents cbocountry2 As WebControl.WebTextBox
+    Friend WithEvents cbocountry As WebControl.WebCombo
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox1 As WebControl.WebTextBox
+    Friend WithEvents cmd_Delete As System.Windows.Forms.Button
+    Friend WithEvents txtSearch As WebControl.WebTextBox
+    Friend WithEvents cmdClear As System.Windows.Forms.Button
+    Friend WithEvents rdoInd As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoCa As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdAuditor As System.Windows.Forms.Button
+    Friend WithEvents cmdWatch As System.Windows.Forms.Button
+    Friend WithEvents cboA10 As WebControl.WebCombo
 End Class

@@ -2043,6 +2043,53 @@ Partial Class Frm_DirectorMas
         Me.GroupBox4.ResumeLayout(False)
         Me.GroupBox4.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
+        Me.btn_SaveDir = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_SaveDir)
+        Me.upddirbtn = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.upddirbtn)
+        Me.lvwDetails = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.lvwDetails)
+        Me.Btn_Finish = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_Finish)
+        Me.Btn_Update = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_Update)
+        Me._BGW = New System.ComponentModel.BackgroundWorker()
+        Me.cmdFill = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdFill)
+        Me.lvwView = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvwView)
+        Me.cmdSubmit1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSubmit1)
+        Me.txtSearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSearch)
+        Me.cmdEndis = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdEndis)
+        Me.cmddisplay = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmddisplay)
+        Me.cmddelete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmddelete)
+        Me.cmdDINSubmit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdDINSubmit)
+        Me.txtDINSearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDINSearch)
+        Me.cmdvdoshow = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdvdoshow)
+        Me.cmdSearchDinVideo = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSearchDinVideo)
+        Me.cmbState = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbState)
+        Me.cmdaddcor = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdaddcor)
+        Me.cmbIsnewDIN = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbIsnewDIN)
+        Me.cmbNewExistInDIR = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbNewExistInDIR)
+        Me.cmdInPanAdditionalDetial = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdInPanAdditionalDetial)
+        Me.Btn_Cancel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_Cancel)
+        Me.btn_Insert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Insert)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2153,4 +2200,28 @@ Partial Class Frm_DirectorMas
     Friend WithEvents BckGrndwrk_ExportFile As System.ComponentModel.BackgroundWorker
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
 
+    Friend WithEvents btn_SaveDir As System.Windows.Forms.Button
+    Friend WithEvents upddirbtn As System.Windows.Forms.Button
+    Friend WithEvents lvwDetails As System.Windows.Forms.Button
+    Friend WithEvents Btn_Finish As System.Windows.Forms.Button
+    Friend WithEvents Btn_Update As System.Windows.Forms.Button
+    Friend WithEvents _BGW As System.ComponentModel.BackgroundWorker
+    Friend WithEvents cmdFill As System.Windows.Forms.Button
+    Friend WithEvents lvwView As System.Windows.Forms.ListView
+    Friend WithEvents cmdSubmit1 As System.Windows.Forms.Button
+    Friend WithEvents txtSearch As WebControl.WebTextBox
+    Friend WithEvents cmdEndis As System.Windows.Forms.Button
+    Friend WithEvents cmddisplay As System.Windows.Forms.Button
+    Friend WithEvents cmddelete As System.Windows.Forms.Button
+    Friend WithEvents cmdDINSubmit As System.Windows.Forms.Button
+    Friend WithEvents txtDINSearch As WebControl.WebTextBox
+    Friend WithEvents cmdvdoshow As System.Windows.Forms.Button
+    Friend WithEvents cmdSearchDinVideo As System.Windows.Forms.Button
+    Friend WithEvents cmbState As WebControl.WebCombo
+    Friend WithEvents cmdaddcor As System.Windows.Forms.Button
+    Friend WithEvents cmbIsnewDIN As WebControl.WebCombo
+    Friend WithEvents cmbNewExistInDIR As WebControl.WebCombo
+    Friend WithEvents cmdInPanAdditionalDetial As System.Windows.Forms.Button
+    Friend WithEvents Btn_Cancel As System.Windows.Forms.Button
+    Friend WithEvents btn_Insert As System.Windows.Forms.Button
 End Class

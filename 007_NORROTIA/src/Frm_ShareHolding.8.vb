@@ -3,7 +3,6 @@ Imports W23ACBLL.W23ACBLL
 Imports W23ACEntity.W23ACEntity
 Imports Brasatia.WebControlCS.WebUtilCs
 Imports AxOWC11
-Imports Interop
 Imports BrasatiaException
 Imports Brasatia.Web.WebUtil23AC
 Imports WebControl.Web23UI.Controls.WebControlCs

@@ -1178,9 +1178,64 @@ Partial Class Frm_Transdetails
         Me.BookGroup.PerformLayout()
         Me.groupbxCshflw.ResumeLayout(False)
         Me.groupbxCshflw.PerformLayout()
+        Me.bgwRefresh = New System.ComponentModel.BackgroundWorker()
+        Me.cb_dispitem = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_dispitem)
+        Me.cb_disprow = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_disprow)
+        Me.cb_dispval = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_dispval)
+        Me.cb_dispgroup = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_dispgroup)
+        Me.cb_disprefno = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_disprefno)
+        Me.rd_value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_value)
+        Me.rd_enddate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_enddate)
+        Me.cb_nullds = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.cb_nullds)
+        Me.im_upd = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.im_upd)
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSave)
+        Me.btnSaveContinue = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveContinue)
+        Me.txtshareHeldbyFrm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtshareHeldbyFrm)
+        Me.cmdClose = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmdClose)
+        Me.TxtnameofTran = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtnameofTran)
+        Me.chkholdings = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkholdings)
+        Me.btnhistory = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnhistory)
+        Me.btnDelete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDelete)
+        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
+    Friend WithEvents bgwRefresh As System.ComponentModel.BackgroundWorker
+    Friend WithEvents cb_dispitem As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_disprow As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dispval As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dispgroup As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_disprefno As System.Windows.Forms.CheckBox
+    Friend WithEvents rd_value As WebControl.WebTextBox
+    Friend WithEvents rd_enddate As WebControl.WebTextBox
+    Friend WithEvents cb_nullds As System.Windows.Forms.CheckBox
+    Friend WithEvents im_upd As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnSaveContinue As System.Windows.Forms.Button
+    Friend WithEvents txtshareHeldbyFrm As WebControl.WebTextBox
+    Friend WithEvents cmdClose As WebControl.WebCombo
+    Friend WithEvents TxtnameofTran As WebControl.WebTextBox
+    Friend WithEvents chkholdings As System.Windows.Forms.CheckBox
+    Friend WithEvents btnhistory As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
 End Class

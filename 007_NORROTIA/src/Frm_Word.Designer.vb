@@ -493,9 +493,31 @@ Partial Class Frm_Word
         CType(Me.SplitContainer4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SplitContainer4.ResumeLayout(False)
         Me.GradientPanel1.ResumeLayout(False)
+        Me.BtnSaveByword = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnSaveByword)
+        Me.btnUpdateFromWord = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnUpdateFromWord)
+        Me.UltraTreeWhere = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.UltraTreeWhere)
+        Me.butClose = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.butClose)
+        Me.bgwClose = New System.ComponentModel.BackgroundWorker()
+        Me.bgwSend = New System.ComponentModel.BackgroundWorker()
+        Me.btnExportAll = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnExportAll)
+        Me.btnAddComment = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAddComment)
         Me.ResumeLayout(False)
 
     End Sub
 
 
+    Friend WithEvents BtnSaveByword As System.Windows.Forms.Button
+    Friend WithEvents btnUpdateFromWord As System.Windows.Forms.Button
+    Friend WithEvents UltraTreeWhere As System.Windows.Forms.TextBox
+    Friend WithEvents butClose As System.Windows.Forms.Button
+    Friend WithEvents bgwClose As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwSend As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnExportAll As System.Windows.Forms.Button
+    Friend WithEvents btnAddComment As System.Windows.Forms.Button
 End Class

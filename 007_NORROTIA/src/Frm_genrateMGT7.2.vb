@@ -5,7 +5,6 @@ Imports nrtfTree.Core
 Imports WebControl
 Imports System.ComponentModel
 Imports WebWinFormsUI.Docking
-Imports A = EITR_XBRL.cci
 Partial Public Class Frm_genrateMGT7
     Inherits System.Windows.Forms.Form
 

@@ -2266,6 +2266,131 @@ Partial Class Frm_genrateMGT7
         Me.Context_Menu.ResumeLayout(False)
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ContextMenuStrip2.ResumeLayout(False)
+        Me.CmdPrefill = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.CmdPrefill)
+        Me.ButPhysicalSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButPhysicalSave)
+        Me.ButUsbJSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButUsbJSave)
+        Me.ButSaveIncentiveScheme = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButSaveIncentiveScheme)
+        Me.DgvTrustee = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.DgvTrustee)
+        Me.CmdDeleteMember = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.CmdDeleteMember)
+        Me.ButSharePhysical = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButSharePhysical)
+        Me.AxOWC11_SharePhy = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.AxOWC11_SharePhy)
+        Me.CmdSubmitMember = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.CmdSubmitMember)
+        Me.ButUsbInformation = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButUsbInformation)
+        Me.CmdSubmitFinancial = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.CmdSubmitFinancial)
+        Me.__ndc0e9c3658a1a3ed1ec94274 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
+        Me.Spreadsheet3 = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.Spreadsheet3)
+        Me.btnLoadPrevious = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadPrevious)
+        Me.btnAuthorisedMember = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAuthorisedMember)
+        Me.btnSetupSheets = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSetupSheets)
+        Me.txtText4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtText4)
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnCancel)
+        Me.btnUpdate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnUpdate)
+        Me.btnLastYear = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLastYear)
+        Me.chk = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk)
+        Me.grd_an29_pan_directors = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.grd_an29_pan_directors)
+        Me.grd_an29_related = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.grd_an29_related)
+        Me.grd_an29_related_previous = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.grd_an29_related_previous)
+        Me.chkFillEasements = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkFillEasements)
+        Me.ChkSaveAll = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkSaveAll)
+        Me.ChkShowStock = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkShowStock)
+        Me.ChkSaveStock = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkSaveStock)
+        Me.ChkSavePrincipalBuss = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkSavePrincipalBuss)
+        Me.ChkSaveHoliday = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkSaveHoliday)
+        Me.RbShareYes = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RbShareYes)
+        Me.RbShareNo = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RbShareNo)
+        Me.Rbpre = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Rbpre)
+        Me.Rbcur = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Rbcur)
+        Me.BtnPreviousSE = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnPreviousSE)
+        Me.BtnCurrentSE = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnCurrentSE)
+        Me.BtnCurrentOwnership = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnCurrentOwnership)
+        Me.BtnPreviousOwnership = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnPreviousOwnership)
+        Me.OWC112 = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.OWC112)
+        Me.BtnCurrentHoliday = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnCurrentHoliday)
+        Me.btnMemberMeeting = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnMemberMeeting)
+        Me.btnPenality = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnPenality)
+        Me.DeletePanalityToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.__n05565904fe65aa6c49626e54.Items.Add(Me.DeletePanalityToolStripMenuItem)
+        Me.dg_detailofpenalty = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dg_detailofpenalty)
+        Me.DeleteMemberToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.__n05565904fe65aa6c49626e54.Items.Add(Me.DeleteMemberToolStripMenuItem)
+        Me.dg_membersfromannualgenmtg = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dg_membersfromannualgenmtg)
+        Me.DeleteMutipleMemberToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.__n05565904fe65aa6c49626e54.Items.Add(Me.DeleteMutipleMemberToolStripMenuItem)
+        Me.DeleteMultiPanalityToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.__n05565904fe65aa6c49626e54.Items.Add(Me.DeleteMultiPanalityToolStripMenuItem)
+        Me.DeleteMultipleDetailcomToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.__n05565904fe65aa6c49626e54.Items.Add(Me.DeleteMultipleDetailcomToolStripMenuItem)
+        Me.cmd_prefill = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmd_prefill)
+        Me.cmd_Generate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmd_Generate)
+        Me.rad_cinNotAllocate = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_cinNotAllocate)
+        Me.rad_CinAllocate = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_CinAllocate)
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox2)
+        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox3)
+        Me.rad_yesLessThan = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_yesLessThan)
+        Me.rad_noLessThan = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_noLessThan)
+        Me.rad_yesMore = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_yesMore)
+        Me.rad_noMore = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_noMore)
+        Me.chk_fromHere = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_fromHere)
+        Me.chk_notFromHere = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_notFromHere)
+        Me.TextBox32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox32)
+        Me.bgwModelSheet = New System.ComponentModel.BackgroundWorker()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -2417,4 +2542,67 @@ Partial Class Frm_genrateMGT7
     Friend WithEvents btn_back As System.Windows.Forms.Button
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Btn_Next_Tab As System.Windows.Forms.Button
+    Friend WithEvents CmdPrefill As System.Windows.Forms.Button
+    Friend WithEvents ButPhysicalSave As System.Windows.Forms.Button
+    Friend WithEvents ButUsbJSave As System.Windows.Forms.Button
+    Friend WithEvents ButSaveIncentiveScheme As System.Windows.Forms.Button
+    Friend WithEvents DgvTrustee As System.Windows.Forms.DataGridView
+    Friend WithEvents CmdDeleteMember As System.Windows.Forms.Button
+    Friend WithEvents ButSharePhysical As System.Windows.Forms.Button
+    Friend WithEvents AxOWC11_SharePhy As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents CmdSubmitMember As System.Windows.Forms.Button
+    Friend WithEvents ButUsbInformation As System.Windows.Forms.Button
+    Friend WithEvents CmdSubmitFinancial As System.Windows.Forms.Button
+    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As System.Windows.Forms.DataGridView
+    Friend WithEvents Spreadsheet3 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents btnLoadPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnAuthorisedMember As System.Windows.Forms.Button
+    Friend WithEvents btnSetupSheets As System.Windows.Forms.Button
+    Friend WithEvents txtText4 As WebControl.WebTextBox
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents btnLastYear As System.Windows.Forms.Button
+    Friend WithEvents chk As System.Windows.Forms.CheckBox
+    Friend WithEvents grd_an29_pan_directors As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents grd_an29_related As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents grd_an29_related_previous As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents chkFillEasements As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSaveAll As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkShowStock As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSaveStock As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSavePrincipalBuss As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkSaveHoliday As System.Windows.Forms.CheckBox
+    Friend WithEvents RbShareYes As System.Windows.Forms.RadioButton
+    Friend WithEvents RbShareNo As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbpre As System.Windows.Forms.Button
+    Friend WithEvents Rbcur As System.Windows.Forms.Button
+    Friend WithEvents BtnPreviousSE As System.Windows.Forms.Button
+    Friend WithEvents BtnCurrentSE As System.Windows.Forms.Button
+    Friend WithEvents BtnCurrentOwnership As System.Windows.Forms.Button
+    Friend WithEvents BtnPreviousOwnership As System.Windows.Forms.Button
+    Friend WithEvents OWC112 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents BtnCurrentHoliday As System.Windows.Forms.Button
+    Friend WithEvents btnMemberMeeting As System.Windows.Forms.Button
+    Friend WithEvents btnPenality As System.Windows.Forms.Button
+    Friend WithEvents DeletePanalityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dg_detailofpenalty As System.Windows.Forms.DataGridView
+    Friend WithEvents DeleteMemberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dg_membersfromannualgenmtg As System.Windows.Forms.DataGridView
+    Friend WithEvents DeleteMutipleMemberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteMultiPanalityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteMultipleDetailcomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmd_prefill As System.Windows.Forms.Button
+    Friend WithEvents cmd_Generate As System.Windows.Forms.Button
+    Friend WithEvents rad_cinNotAllocate As System.Windows.Forms.RadioButton
+    Friend WithEvents rad_CinAllocate As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents rad_yesLessThan As System.Windows.Forms.RadioButton
+    Friend WithEvents rad_noLessThan As System.Windows.Forms.RadioButton
+    Friend WithEvents rad_yesMore As System.Windows.Forms.RadioButton
+    Friend WithEvents rad_noMore As System.Windows.Forms.RadioButton
+    Friend WithEvents chk_fromHere As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_notFromHere As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox32 As WebControl.WebTextBox
+    Friend WithEvents bgwModelSheet As System.ComponentModel.BackgroundWorker
 End Class

@@ -15,4 +15,7 @@ Partial Friend NotInheritable Class ListViewItemComparer
         End Set
     End Property
 
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+        Return String.Compare(CType(x, ListViewItem).SubItems(m_SortColumn).Text, CType(y, ListViewItem).SubItems(m_SortColumn).Text)
+    End Function
 End Class

@@ -894,6 +894,38 @@ Partial Class RegisterMBP_4
         Me.GroupBox1.PerformLayout()
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ContextMenuStrip2.ResumeLayout(False)
+        Me.BtnUpdate4b = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnUpdate4b)
+        Me.BtnUpdate4ii = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnUpdate4ii)
+        Me.BtnLoad4ii = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnLoad4ii)
+        Me.BtnLoad4b = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.BtnLoad4b)
+        Me.cmdSign = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSign)
+        Me.dgvDataMBP4_2 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvDataMBP4_2)
+        Me.dgvDataMBP4_1 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvDataMBP4_1)
+        Me.cmdCloseMBP3 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdCloseMBP3)
+        Me.cmdSaveMBP3 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSaveMBP3)
+        Me.cmdsearchMBP3 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdsearchMBP3)
+        Me.cmdDeleteMBP3 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdDeleteMBP3)
+        Me.cmdaddMBP3 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdaddMBP3)
+        Me.DgStock = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.DgStock)
+        Me.btn_4_delete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_4_delete)
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.DataGridView1)
+        Me.tbtn_reportview = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.tbtn_reportview)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -951,4 +983,20 @@ Partial Class RegisterMBP_4
     Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column25 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BtnUpdate4b As System.Windows.Forms.Button
+    Friend WithEvents BtnUpdate4ii As System.Windows.Forms.Button
+    Friend WithEvents BtnLoad4ii As System.Windows.Forms.Button
+    Friend WithEvents BtnLoad4b As System.Windows.Forms.Button
+    Friend WithEvents cmdSign As System.Windows.Forms.Button
+    Friend WithEvents dgvDataMBP4_2 As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvDataMBP4_1 As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdCloseMBP3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSaveMBP3 As System.Windows.Forms.Button
+    Friend WithEvents cmdsearchMBP3 As System.Windows.Forms.Button
+    Friend WithEvents cmdDeleteMBP3 As System.Windows.Forms.Button
+    Friend WithEvents cmdaddMBP3 As System.Windows.Forms.Button
+    Friend WithEvents DgStock As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_4_delete As System.Windows.Forms.Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents tbtn_reportview As System.Windows.Forms.Button
 End Class

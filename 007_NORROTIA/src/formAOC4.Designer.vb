@@ -1650,6 +1650,73 @@ Partial Class formAOC4
         Me.GroupBox18.PerformLayout()
         Me.gbDateChange.ResumeLayout(False)
         Me.gbDateChange.PerformLayout()
+        Me.btnColumns = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnColumns)
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSave)
+        Me.btn_cancel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_cancel)
+        Me.exlOpr = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.exlOpr)
+        Me.TextBox274 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox274)
+        Me.TextBox275 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox275)
+        Me.Button15 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button15)
+        Me.btnLoadExcel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadExcel)
+        Me.bwExcel = New System.ComponentModel.BackgroundWorker()
+        Me.btnDelRows = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDelRows)
+        Me.btnDelRec = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDelRec)
+        Me.btnDelete = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDelete)
+        Me.btnDelete2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDelete2)
+        Me.oSpreadsheet = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.oSpreadsheet)
+        Me.txtDecimal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDecimal)
+        Me.__n36a9e7f1c95b82ffb99743e0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n36a9e7f1c95b82ffb99743e0)
+        Me.__n690ba5b8a42559f61d848e99 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n690ba5b8a42559f61d848e99)
+        Me.__n57a811f1ed181bb2fd2786c1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n57a811f1ed181bb2fd2786c1)
+        Me.__ndf5a59a3fc11519aaa5e9566 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__ndf5a59a3fc11519aaa5e9566)
+        Me.__n4e354948009000152409650b = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n4e354948009000152409650b)
+        Me.__ndffc5883aeb580c84ea339b2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
+        Me.__n434437dd2e551013d4d24b6c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n434437dd2e551013d4d24b6c)
+        Me.__n2d88972e9536ba54deed37db = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2d88972e9536ba54deed37db)
+        Me.__nc79b932e1e1da3c0e098e5ad = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc79b932e1e1da3c0e098e5ad)
+        Me.__n8655173af1ec080de2dae0c6 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
+        Me.__n5ef358b2b0d9ec7733f53e68 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n5ef358b2b0d9ec7733f53e68)
+        Me.__n62c5e5f8411632eb7f39af42 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n62c5e5f8411632eb7f39af42)
+        Me.__n3d73c0c831c942c1996ca667 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.__n3d73c0c831c942c1996ca667)
+        Me.__n873003201bf934ec46e1bb3e = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n873003201bf934ec46e1bb3e)
+        Me.__n907fc8ee5625eb4ce539e155 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n907fc8ee5625eb4ce539e155)
+        Me.__nb0dc5c381a7c21a3fa9fdc2b = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nb0dc5c381a7c21a3fa9fdc2b)
+        Me.__nbd4fc42a21f1f860a1030e6e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbd4fc42a21f1f860a1030e6e)
+        Me.oSpreadsheet1 = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.oSpreadsheet1)
+        Me.oSpreadsheet2 = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.oSpreadsheet2)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1749,4 +1816,38 @@ Partial Class formAOC4
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnNextSP As System.Windows.Forms.Button
     Friend WithEvents btnPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnColumns As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btn_cancel As System.Windows.Forms.Button
+    Friend WithEvents exlOpr As WebControl.WebTextBox
+    Friend WithEvents TextBox274 As WebControl.WebTextBox
+    Friend WithEvents TextBox275 As WebControl.WebTextBox
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents btnLoadExcel As System.Windows.Forms.Button
+    Friend WithEvents bwExcel As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnDelRows As System.Windows.Forms.Button
+    Friend WithEvents btnDelRec As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnDelete2 As System.Windows.Forms.Button
+    Friend WithEvents oSpreadsheet As WebControl.WebTextBox
+    Friend WithEvents txtDecimal As WebControl.WebTextBox
+    Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As WebControl.WebTextBox
+    Friend WithEvents __n690ba5b8a42559f61d848e99 As System.Windows.Forms.Button
+    Friend WithEvents __n57a811f1ed181bb2fd2786c1 As System.Windows.Forms.Button
+    Friend WithEvents __ndf5a59a3fc11519aaa5e9566 As System.Windows.Forms.Button
+    Friend WithEvents __n4e354948009000152409650b As System.Windows.Forms.Button
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As System.Windows.Forms.Button
+    Friend WithEvents __n434437dd2e551013d4d24b6c As WebControl.WebTextBox
+    Friend WithEvents __n2d88972e9536ba54deed37db As WebControl.WebTextBox
+    Friend WithEvents __nc79b932e1e1da3c0e098e5ad As WebControl.WebTextBox
+    Friend WithEvents __n8655173af1ec080de2dae0c6 As System.Windows.Forms.CheckBox
+    Friend WithEvents __n5ef358b2b0d9ec7733f53e68 As WebControl.WebTextBox
+    Friend WithEvents __n62c5e5f8411632eb7f39af42 As System.Windows.Forms.CheckBox
+    Friend WithEvents __n3d73c0c831c942c1996ca667 As WebControl.WebCombo
+    Friend WithEvents __n873003201bf934ec46e1bb3e As System.Windows.Forms.CheckBox
+    Friend WithEvents __n907fc8ee5625eb4ce539e155 As System.Windows.Forms.CheckBox
+    Friend WithEvents __nb0dc5c381a7c21a3fa9fdc2b As System.Windows.Forms.Button
+    Friend WithEvents __nbd4fc42a21f1f860a1030e6e As WebControl.WebTextBox
+    Friend WithEvents oSpreadsheet1 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents oSpreadsheet2 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
 End Class

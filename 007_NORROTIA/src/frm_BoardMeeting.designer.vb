@@ -1328,6 +1328,46 @@ Partial Class frm_BoardMeeting
         Me.ContextMenuStrip1_Contract.ResumeLayout(False)
         Me.ContextMenuStrip2_common_clause.ResumeLayout(False)
         Me.ContextMenuStrip3.ResumeLayout(False)
+        Me.btnRefresh = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnRefresh)
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnExit)
+        Me.dgvPresent = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvPresent)
+        Me.dgvDelegate = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvDelegate)
+        Me.txtSearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSearch)
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSave)
+        Me.mnuDelete = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStripMeetings.Items.Add(Me.mnuDelete)
+        Me.dgv_Mem_list = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgv_Mem_list)
+        Me.PnlBalSheet = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.PnlBalSheet)
+        Me.lstBx_Available = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lstBx_Available)
+        Me.lstBx_Apt = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lstBx_Apt)
+        Me.btn_Add = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Add)
+        Me.btn_Remove = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Remove)
+        Me.mnu_Add = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStripMeetings.Items.Add(Me.mnu_Add)
+        Me.mnu_Remove = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStripMeetings.Items.Add(Me.mnu_Remove)
+        Me.chkBx_Other = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkBx_Other)
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button1)
+        Me.btnResolMaster = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnResolMaster)
+        Me.chkselectall = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkselectall)
+        Me.btn_mnually = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_mnually)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1419,4 +1459,24 @@ Partial Class frm_BoardMeeting
     Friend WithEvents RemoveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
+    Friend WithEvents btnRefresh As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents dgvPresent As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvDelegate As System.Windows.Forms.DataGridView
+    Friend WithEvents txtSearch As WebControl.WebTextBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgv_Mem_list As System.Windows.Forms.DataGridView
+    Friend WithEvents PnlBalSheet As System.Windows.Forms.Button
+    Friend WithEvents lstBx_Available As System.Windows.Forms.ListView
+    Friend WithEvents lstBx_Apt As System.Windows.Forms.ListView
+    Friend WithEvents btn_Add As System.Windows.Forms.Button
+    Friend WithEvents btn_Remove As System.Windows.Forms.Button
+    Friend WithEvents mnu_Add As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_Remove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkBx_Other As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnResolMaster As System.Windows.Forms.Button
+    Friend WithEvents chkselectall As System.Windows.Forms.CheckBox
+    Friend WithEvents btn_mnually As System.Windows.Forms.Button
 End Class

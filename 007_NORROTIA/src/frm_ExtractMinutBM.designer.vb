@@ -833,7 +833,19 @@ Partial Class frm_ExtractMinutBM
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ContextMenuStrip2.ResumeLayout(False)
         Me.ContextMenuStrip3.ResumeLayout(False)
+        Me.cmdCreateD = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdCreateD)
+        Me.lnkSupport = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.lnkSupport)
+        Me.txtContoLantelix = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtContoLantelix)
+        Me.LvwNote = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.LvwNote)
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents cmdCreateD As System.Windows.Forms.Button
+    Friend WithEvents lnkSupport As System.Windows.Forms.Button
+    Friend WithEvents txtContoLantelix As WebControl.WebTextBox
+    Friend WithEvents LvwNote As System.Windows.Forms.ListView
 End Class

@@ -635,7 +635,105 @@ Partial Class frm_FinancialTagging
         Me.Panel3.PerformLayout()
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.ContextMenuStrip2.ResumeLayout(False)
+        Me.btn_SectorVedio = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_SectorVedio)
+        Me.btn_Finish = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Finish)
+        Me.treefinancialtag = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.treefinancialtag)
+        Me.btnTag = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnTag)
+        Me.CmbLabel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.CmbLabel)
+        Me.Tree_TamplateLabel = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.Tree_TamplateLabel)
+        Me.btn_Untag = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Untag)
+        Me.btn_Calculate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Calculate)
+        Me.mnu_FootNote = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cms_ribbon.Items.Add(Me.mnu_FootNote)
+        Me.mnu_FootNotePrevious = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cms_ribbon.Items.Add(Me.mnu_FootNotePrevious)
+        Me.Grid_Financial = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.Grid_Financial)
+        Me.btn_Help = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.btn_Help)
+        Me.mnu_ViewDetails = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cms_ribbon.Items.Add(Me.mnu_ViewDetails)
+        Me.bgw_Process = New System.ComponentModel.BackgroundWorker()
+        Me.tagNodeSource = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.tagNodeSource)
+        Me.saveNodeSource = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.saveNodeSource)
+        Me.btn_AddStructure = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_AddStructure)
+        Me.btn_RevenueRes = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_RevenueRes)
+        Me.btn_KeyFinData = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_KeyFinData)
+        Me.grd_statutory = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grd_statutory)
+        Me.Treenode_AddPleaseSpecfiy_ = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Treenode_AddPleaseSpecfiy_)
+        Me.__nb7586d310e5efb1b7d10a917 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nb7586d310e5efb1b7d10a917)
+        Me.GxgvInputSheetTreeGrid = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.GxgvInputSheetTreeGrid)
+        Me.lnk_Expand_one_level = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.lnk_Expand_one_level)
+        Me.RadGridView = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.RadGridView)
+        Me.Xpgrid = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.Xpgrid)
+        Me.RadMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cms_ribbon.Items.Add(Me.RadMenuItem11)
+        Me.RadMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.cms_ribbon.Items.Add(Me.RadMenuItem14)
+        Me.lnk_insert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.lnk_insert)
+        Me.btnLoadDocument = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadDocument)
+        Me.btnOpenExcel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnOpenExcel)
+        Me.tgvw = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tgvw)
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnCancel)
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents btn_SectorVedio As System.Windows.Forms.Button
+    Friend WithEvents btn_Finish As System.Windows.Forms.Button
+    Friend WithEvents treefinancialtag As System.Windows.Forms.DataGridView
+    Friend WithEvents btnTag As System.Windows.Forms.Button
+    Friend WithEvents CmbLabel As System.Windows.Forms.Button
+    Friend WithEvents Tree_TamplateLabel As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_Untag As System.Windows.Forms.Button
+    Friend WithEvents btn_Calculate As System.Windows.Forms.Button
+    Friend WithEvents mnu_FootNote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_FootNotePrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Grid_Financial As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_Help As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents mnu_ViewDetails As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bgw_Process As System.ComponentModel.BackgroundWorker
+    Friend WithEvents tagNodeSource As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents saveNodeSource As System.Windows.Forms.Button
+    Friend WithEvents btn_AddStructure As System.Windows.Forms.Button
+    Friend WithEvents btn_RevenueRes As System.Windows.Forms.Button
+    Friend WithEvents btn_KeyFinData As System.Windows.Forms.Button
+    Friend WithEvents grd_statutory As System.Windows.Forms.DataGridView
+    Friend WithEvents Treenode_AddPleaseSpecfiy_ As System.Windows.Forms.Button
+    Friend WithEvents __nb7586d310e5efb1b7d10a917 As System.Windows.Forms.Button
+    Friend WithEvents GxgvInputSheetTreeGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents lnk_Expand_one_level As System.Windows.Forms.Button
+    Friend WithEvents RadGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents Xpgrid As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents RadMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RadMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lnk_insert As System.Windows.Forms.Button
+    Friend WithEvents btnLoadDocument As System.Windows.Forms.Button
+    Friend WithEvents btnOpenExcel As System.Windows.Forms.Button
+    Friend WithEvents tgvw As WebControl.WebTextBox
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
 End Class

@@ -3,7 +3,6 @@
 Imports System.Windows.Forms
 Imports W23ACEntity.Entity
 Imports Brasatia.Web.Registration
-Imports Interop
 
 #End Region
 

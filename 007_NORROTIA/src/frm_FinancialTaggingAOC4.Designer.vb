@@ -653,10 +653,158 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Panel1.PerformLayout()
         Me.con_Tagthuyetminh.ResumeLayout(False)
         Me.optMenuRightTagDinhNghia.ResumeLayout(False)
+        Me.m_Exit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.m_Exit)
+        Me.mnu_Tag = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.mnu_Tag)
+        Me.mnu_AddSameRuleToNext = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.mnu_AddSameRuleToNext)
+        Me.mnu_TagSameRuleInNext = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.mnu_TagSameRuleInNext)
+        Me.mnu_ClearSameRuleInNext = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.mnu_ClearSameRuleInNext)
+        Me.tre_TransactionBS = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.tre_TransactionBS)
+        Me.btn_AddEquityNodes = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_AddEquityNodes)
+        Me.btn_Retrieve = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Retrieve)
+        Me._Grd1_TrGrd1 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me._Grd1_TrGrd1)
+        Me.btn_FeedLiab = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_FeedLiab)
+        Me.__n4d7b3ef7300acf70c892d832 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__n4d7b3ef7300acf70c892d832)
+        Me.Button17 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button17)
+        Me.MenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.MenuItem1)
+        Me.MenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.MenuItem2)
+        Me.dgvMain = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvMain)
+        Me.btnViewValue = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnViewValue)
+        Me.AxWebButton = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.AxWebButton)
+        Me.Btn_ViewDetails = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_ViewDetails)
+        Me.bgwLoad = New System.ComponentModel.BackgroundWorker()
+        Me.btnSaveESG = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveESG)
+        Me.btnSaveNet = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.btnSaveNet)
+        Me.btnSaveEnvironment = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveEnvironment)
+        Me.btn_ProfitandLoss_Insert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_ProfitandLoss_Insert)
+        Me.btn_cashInsert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_cashInsert)
+        Me.btn_balanceSheetInsert = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_balanceSheetInsert)
+        Me.btnSaveAOC41_L = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveAOC41_L)
+        Me.btnSaveAOC41_P = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveAOC41_P)
+        Me.btn_PrevYearTag = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_PrevYearTag)
+        Me.__nf94d7226f46fe9ddfec9f135 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nf94d7226f46fe9ddfec9f135)
+        Me.__ne8546cc76760ca144478fd5a = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__ne8546cc76760ca144478fd5a)
+        Me.__n988af319139bfea146ca2abd = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n988af319139bfea146ca2abd)
+        Me.__nd2b626dae0c97499d0cc2bdc = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nd2b626dae0c97499d0cc2bdc)
+        Me.__n76041893ded822cad95e7825 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n76041893ded822cad95e7825)
+        Me.__nd26b715881de3752c4e857a1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
+        Me.tvList = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tvList)
+        Me.btnLoadPresentation = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadPresentation)
+        Me.btnLoadFootnotes = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadFootnotes)
+        Me.btnLoadTagging = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadTagging)
+        Me.btnLoadTree = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadTree)
+        Me.btn_refresh = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.Controls.Add(Me.btn_refresh)
+        Me.dx_aocftagging = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dx_aocftagging)
+        Me.mnu_expandactivity = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL.Items.Add(Me.mnu_expandactivity)
+        Me.__n77adfc95029e73b173f60e55 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n77adfc95029e73b173f60e55)
+        Me.__nab897fbdedfa502b2d839b6a = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nab897fbdedfa502b2d839b6a)
+        Me.__n50cff72c8e550546d661ec23 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n50cff72c8e550546d661ec23)
+        Me.btnTag = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnTag)
+        Me.btnLoadWordDoc = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnLoadWordDoc)
+        Me.btnImportFromExcel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnImportFromExcel)
+        Me.dgr_ThoMo = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgr_ThoMo)
+        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.ResumeLayout(False)
 
     End Sub
 
 #End Region
 
+    Friend WithEvents m_Exit As System.Windows.Forms.Button
+    Friend WithEvents mnu_Tag As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_AddSameRuleToNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_TagSameRuleInNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_ClearSameRuleInNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tre_TransactionBS As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_AddEquityNodes As System.Windows.Forms.Button
+    Friend WithEvents btn_Retrieve As System.Windows.Forms.Button
+    Friend WithEvents _Grd1_TrGrd1 As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_FeedLiab As System.Windows.Forms.Button
+    Friend WithEvents __n4d7b3ef7300acf70c892d832 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents MenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgvMain As System.Windows.Forms.DataGridView
+    Friend WithEvents btnViewValue As System.Windows.Forms.Button
+    Friend WithEvents AxWebButton As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents Btn_ViewDetails As System.Windows.Forms.Button
+    Friend WithEvents bgwLoad As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnSaveESG As System.Windows.Forms.Button
+    Friend WithEvents btnSaveNet As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents btnSaveEnvironment As System.Windows.Forms.Button
+    Friend WithEvents btn_ProfitandLoss_Insert As System.Windows.Forms.Button
+    Friend WithEvents btn_cashInsert As System.Windows.Forms.Button
+    Friend WithEvents btn_balanceSheetInsert As System.Windows.Forms.Button
+    Friend WithEvents btnSaveAOC41_L As System.Windows.Forms.Button
+    Friend WithEvents btnSaveAOC41_P As System.Windows.Forms.Button
+    Friend WithEvents btn_PrevYearTag As System.Windows.Forms.Button
+    Friend WithEvents __nf94d7226f46fe9ddfec9f135 As System.Windows.Forms.Button
+    Friend WithEvents __ne8546cc76760ca144478fd5a As System.Windows.Forms.Button
+    Friend WithEvents __n988af319139bfea146ca2abd As System.Windows.Forms.Button
+    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As System.Windows.Forms.Button
+    Friend WithEvents __n76041893ded822cad95e7825 As System.Windows.Forms.Button
+    Friend WithEvents __nd26b715881de3752c4e857a1 As System.Windows.Forms.Button
+    Friend WithEvents tvList As WebControl.WebTextBox
+    Friend WithEvents btnLoadPresentation As System.Windows.Forms.Button
+    Friend WithEvents btnLoadFootnotes As System.Windows.Forms.Button
+    Friend WithEvents btnLoadTagging As System.Windows.Forms.Button
+    Friend WithEvents btnLoadTree As System.Windows.Forms.Button
+    Friend WithEvents btn_refresh As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents dx_aocftagging As System.Windows.Forms.DataGridView
+    Friend WithEvents mnu_expandactivity As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents __n77adfc95029e73b173f60e55 As System.Windows.Forms.Button
+    Friend WithEvents __nab897fbdedfa502b2d839b6a As System.Windows.Forms.Button
+    Friend WithEvents __n50cff72c8e550546d661ec23 As System.Windows.Forms.Button
+    Friend WithEvents btnTag As System.Windows.Forms.Button
+    Friend WithEvents btnLoadWordDoc As System.Windows.Forms.Button
+    Friend WithEvents btnImportFromExcel As System.Windows.Forms.Button
+    Friend WithEvents dgr_ThoMo As System.Windows.Forms.DataGridView
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
 End Class

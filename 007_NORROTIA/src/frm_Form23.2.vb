@@ -1626,6 +1626,52 @@ Partial Public Class frm_Form23
         Me.tbp_motore.ResumeLayout(False)
         Me.grb_blds_motore.ResumeLayout(False)
         Me.grb_blds_motore.PerformLayout()
+        Me.btnAdd13 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAdd13)
+        Me.Auditors_Report_NumGrid1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Auditors_Report_NumGrid1)
+        Me.btnResolutionRefresh = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnResolutionRefresh)
+        Me.btnAdd14 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAdd14)
+        Me.Details_Of_Agreement_NumGrid1 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.Details_Of_Agreement_NumGrid1)
+        Me.cmdClose1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdClose1)
+        Me.chbchkIsEnableDropDownonYES = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chbchkIsEnableDropDownonYES)
+        Me.cmdSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSave)
+        Me.ctr_Check742 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ctr_Check742)
+        Me.ctr_Check744 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ctr_Check744)
+        Me.cmb_FR231013 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_FR231013)
+        Me.btn_Load = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Load)
+        Me.btn_GenerateForm23 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_GenerateForm23)
+        Me.Button_AddLiqInfo = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button_AddLiqInfo)
+        Me.ListView_LiquidatorInfo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ListView_LiquidatorInfo)
+        Me.cmb_IndType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_IndType)
+        Me.rbtn_IndSelcted = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_IndSelcted)
+        Me.rbtn_IndNotSelected = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_IndNotSelected)
+        Me.chk_AuditReportNAReservation = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_AuditReportNAReservation)
+        Me.chk_MD_RE = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_MD_RE)
+        Me.chk_TotalComIncOthChanges = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_TotalComIncOthChanges)
+        Me.cmb_TotalComIncOthChangesRemark = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_TotalComIncOthChangesRemark)
+        Me.btn_Next = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Next)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1840,4 +1886,27 @@ Partial Public Class frm_Form23
     ''' </summary>
     Friend WithEvents cmd_mt_save_close As System.Windows.Forms.Button
     Friend WithEvents btn_mt_cancel As System.Windows.Forms.Button
+    Friend WithEvents btnAdd13 As System.Windows.Forms.Button
+    Friend WithEvents Auditors_Report_NumGrid1 As WebControl.WebTextBox
+    Friend WithEvents btnResolutionRefresh As System.Windows.Forms.Button
+    Friend WithEvents btnAdd14 As System.Windows.Forms.Button
+    Friend WithEvents Details_Of_Agreement_NumGrid1 As System.Windows.Forms.ListView
+    Friend WithEvents cmdClose1 As System.Windows.Forms.Button
+    Friend WithEvents chbchkIsEnableDropDownonYES As WebControl.WebCheckBox
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents ctr_Check742 As WebControl.WebCheckBox
+    Friend WithEvents ctr_Check744 As WebControl.WebCheckBox
+    Friend WithEvents cmb_FR231013 As WebControl.WebCombo
+    Friend WithEvents btn_Load As System.Windows.Forms.Button
+    Friend WithEvents btn_GenerateForm23 As System.Windows.Forms.Button
+    Friend WithEvents Button_AddLiqInfo As System.Windows.Forms.Button
+    Friend WithEvents ListView_LiquidatorInfo As WebControl.WebTextBox
+    Friend WithEvents cmb_IndType As WebControl.WebCombo
+    Friend WithEvents rbtn_IndSelcted As WebControl.WebRadioButton
+    Friend WithEvents rbtn_IndNotSelected As WebControl.WebRadioButton
+    Friend WithEvents chk_AuditReportNAReservation As WebControl.WebCheckBox
+    Friend WithEvents chk_MD_RE As WebControl.WebCheckBox
+    Friend WithEvents chk_TotalComIncOthChanges As WebControl.WebCheckBox
+    Friend WithEvents cmb_TotalComIncOthChangesRemark As WebControl.WebCombo
+    Friend WithEvents btn_Next As System.Windows.Forms.Button
 End Class

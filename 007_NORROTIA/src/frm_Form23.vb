@@ -1,4 +1,3 @@
-Imports A = PelleliaCommonFunctions.PelleliaCommonRoutines
 Imports W23ACBLL.Form23_BLL
 Imports W23ACEntity.Form23_Entity
 

@@ -1196,8 +1196,46 @@ Partial Class frm_Form32
         Me.__nbeead77994cf573341ec17b5.PerformLayout()
         ' The form's own layout resumes last, after every child container has been resumed,
         ' matching the order in which they were suspended.
+        Me.__nf299791cddd3d6664f667084 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__nf299791cddd3d6664f667084)
+        Me.__ndc0e9c3658a1a3ed1ec94274 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
+        Me.__n2b4c342f5433ebe591a1da77 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n2b4c342f5433ebe591a1da77)
+        Me.__n01ba4719c80b6fe911b091a7 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n01ba4719c80b6fe911b091a7)
+        Me.__n83891d7fe85c33e52c8b4e58 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n83891d7fe85c33e52c8b4e58)
+        Me.dgv_F12A2 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgv_F12A2)
+        Me.rdb_F12A1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_F12A1)
+        Me.rdb_F12A2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_F12A2)
+        Me.btn_F12A1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_F12A1)
+        Me.btn_F12A2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_F12A2)
+        Me.bgw1 = New System.ComponentModel.BackgroundWorker()
+        Me.btnChkToolDir = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnChkToolDir)
+        Me.btnGib = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnGib)
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents __nf299791cddd3d6664f667084 As System.Windows.Forms.DataGridView
+    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As System.Windows.Forms.DataGridView
+    Friend WithEvents __n2b4c342f5433ebe591a1da77 As System.Windows.Forms.CheckBox
+    Friend WithEvents __n01ba4719c80b6fe911b091a7 As System.Windows.Forms.CheckBox
+    Friend WithEvents __n83891d7fe85c33e52c8b4e58 As System.Windows.Forms.Button
+    Friend WithEvents dgv_F12A2 As System.Windows.Forms.DataGridView
+    Friend WithEvents rdb_F12A1 As WebControl.WebRadioButton
+    Friend WithEvents rdb_F12A2 As WebControl.WebRadioButton
+    Friend WithEvents btn_F12A1 As System.Windows.Forms.Button
+    Friend WithEvents btn_F12A2 As System.Windows.Forms.Button
+    Friend WithEvents bgw1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnChkToolDir As System.Windows.Forms.Button
+    Friend WithEvents btnGib As System.Windows.Forms.Button
 End Class

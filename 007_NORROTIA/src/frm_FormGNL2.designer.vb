@@ -1321,6 +1321,57 @@ Partial Class frm_FormGNL2
         Me.__ne707bb0255363ce4af4d59c8.ResumeLayout(A.j.re(135672) <> 0)
         Me.__ne707bb0255363ce4af4d59c8.PerformLayout()
         Me.ResumeLayout(A.j.re(135676) <> 0)
+        Me.btn_xbrl = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_xbrl)
+        Me.chk_option1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option1)
+        Me.chk_option2 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option2)
+        Me.chk_option3 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option3)
+        Me.chk_option4 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option4)
+        Me.chk_option5 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option5)
+        Me.chk_option6 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option6)
+        Me.chk_option7 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option7)
+        Me.chk_option8 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option8)
+        Me.chk_option9 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option9)
+        Me.chk_option10 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option10)
+        Me.chk_option11 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option11)
+        Me.rbt_other = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbt_other)
+        Me.chk_option12 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option12)
+        Me.chk_option13 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option13)
+        Me.chk_option14 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option14)
+        Me.chk_option15 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_option15)
+        Me.rbt_lumpsum = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbt_lumpsum)
+        Me.txt_hire_date = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_hire_date)
+        Me.txt_signature = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_signature)
+        Me.bgr_Costruisci = New System.ComponentModel.BackgroundWorker()
+        Me.pnl_main = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnl_main)
+        Me.btn_Flow = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Flow)
+        Me.btn_WordUploadtemp = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_WordUploadtemp)
+        Me.TextBox14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox14)
+        Me.DateTimePicker2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.DateTimePicker2)
 
     End Sub
 
@@ -1424,4 +1475,30 @@ Partial Class frm_FormGNL2
     Friend WithEvents __n67586e98fad27da0b9968bc0 As System.Windows.Forms.Button
     Friend WithEvents __nca358758f6d27e6cf4527293 As System.Windows.Forms.Button
     Friend WithEvents __n0ce3940bebf2b22a5d2108ec As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btn_xbrl As System.Windows.Forms.Button
+    Friend WithEvents chk_option1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option11 As System.Windows.Forms.CheckBox
+    Friend WithEvents rbt_other As WebControl.WebRadioButton
+    Friend WithEvents chk_option12 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option13 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option14 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_option15 As System.Windows.Forms.CheckBox
+    Friend WithEvents rbt_lumpsum As WebControl.WebRadioButton
+    Friend WithEvents txt_hire_date As WebControl.WebTextBox
+    Friend WithEvents txt_signature As WebControl.WebTextBox
+    Friend WithEvents bgr_Costruisci As System.ComponentModel.BackgroundWorker
+    Friend WithEvents pnl_main As System.Windows.Forms.Panel
+    Friend WithEvents btn_Flow As System.Windows.Forms.Button
+    Friend WithEvents btn_WordUploadtemp As System.Windows.Forms.Button
+    Friend WithEvents TextBox14 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker2 As WebControl.WebTextBox
 End Class

@@ -1464,6 +1464,64 @@ Partial Class frm_ShareAllotment
         Me.Panel1.ResumeLayout(false)
         Me.Panel1.PerformLayout
         Me.ResumeLayout(false)
+        Me.txtCodeBook = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCodeBook)
+        Me.dtgrdCapitalAllot = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dtgrdCapitalAllot)
+        Me.btnNew = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnNew)
+        Me.dtgrdCapitalDetails = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dtgrdCapitalDetails)
+        Me.cmbCapitalType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCapitalType)
+        Me.btnClear = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnClear)
+        Me.chkCapitalDataFromAkta = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCapitalDataFromAkta)
+        Me.btnClose = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnClose)
+        Me.chkSelectAll = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkSelectAll)
+        Me.__ne77b9a9ae9e30b0dbdb6f510 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__ne77b9a9ae9e30b0dbdb6f510)
+        Me.__necabcf9456f655b8133caeb0 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__necabcf9456f655b8133caeb0)
+        Me.__n4e354948009000152409650b = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.__n4e354948009000152409650b)
+        Me.__n62c5e5f8411632eb7f39af42 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n62c5e5f8411632eb7f39af42)
+        Me.__n67586e98fad27da0b9968bc0 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n67586e98fad27da0b9968bc0)
+        Me.__ndffc5883aeb580c84ea339b2 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
+        Me.__n4d7b3ef7300acf70c892d832 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.__n4d7b3ef7300acf70c892d832)
+        Me.__nc555eab45d08845ae9f10d45 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__nc555eab45d08845ae9f10d45)
+        Me.__n88a570240d07fd1ed883b7b9 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n88a570240d07fd1ed883b7b9)
+        Me.__n084fed08b978af4d7d196a74 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n084fed08b978af4d7d196a74)
+        Me.__n332078622e9d44ebffd2e1df = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n332078622e9d44ebffd2e1df)
+        Me.grdIssuedShare = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdIssuedShare)
+        Me.grdShareAllotment = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdShareAllotment)
+        Me.btn_Up = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Up)
+        Me._SaveNote = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me._SaveNote)
+        Me.chkSingleCertificate = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkSingleCertificate)
+        Me.btnHideCertificate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnHideCertificate)
+        Me.txtShareTotal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtShareTotal)
+        Me.chkAllotAll = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkAllotAll)
+        Me.btnMoveUp = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnMoveUp)
 
 End Sub
     Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
@@ -1544,4 +1602,33 @@ End Sub
     Friend WithEvents btndelete As System.Windows.Forms.Button
     Friend WithEvents btnexceltemplate As System.Windows.Forms.Button
     Friend WithEvents btncancel As System.Windows.Forms.Button
+    Friend WithEvents txtCodeBook As WebControl.WebTextBox
+    Friend WithEvents dtgrdCapitalAllot As System.Windows.Forms.DataGridView
+    Friend WithEvents btnNew As System.Windows.Forms.Button
+    Friend WithEvents dtgrdCapitalDetails As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbCapitalType As WebControl.WebCombo
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents chkCapitalDataFromAkta As System.Windows.Forms.CheckBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents chkSelectAll As System.Windows.Forms.CheckBox
+    Friend WithEvents __ne77b9a9ae9e30b0dbdb6f510 As System.Windows.Forms.Button
+    Friend WithEvents __necabcf9456f655b8133caeb0 As System.Windows.Forms.DataGridView
+    Friend WithEvents __n4e354948009000152409650b As System.Windows.Forms.CheckBox
+    Friend WithEvents __n62c5e5f8411632eb7f39af42 As System.Windows.Forms.Button
+    Friend WithEvents __n67586e98fad27da0b9968bc0 As System.Windows.Forms.Button
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As System.Windows.Forms.DataGridView
+    Friend WithEvents __n4d7b3ef7300acf70c892d832 As WebControl.WebCombo
+    Friend WithEvents __nc555eab45d08845ae9f10d45 As System.Windows.Forms.Button
+    Friend WithEvents __n88a570240d07fd1ed883b7b9 As System.Windows.Forms.Button
+    Friend WithEvents __n084fed08b978af4d7d196a74 As System.Windows.Forms.Button
+    Friend WithEvents __n332078622e9d44ebffd2e1df As System.Windows.Forms.Button
+    Friend WithEvents grdIssuedShare As System.Windows.Forms.DataGridView
+    Friend WithEvents grdShareAllotment As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_Up As System.Windows.Forms.Button
+    Friend WithEvents _SaveNote As System.Windows.Forms.Button
+    Friend WithEvents chkSingleCertificate As System.Windows.Forms.CheckBox
+    Friend WithEvents btnHideCertificate As System.Windows.Forms.Button
+    Friend WithEvents txtShareTotal As WebControl.WebTextBox
+    Friend WithEvents chkAllotAll As System.Windows.Forms.CheckBox
+    Friend WithEvents btnMoveUp As System.Windows.Forms.Button
 End Class

@@ -1683,8 +1683,95 @@ Partial Class frm_ShareCapital
         Me.__n4bf5122f344554c53bde2ebb.PerformLayout()
         Me.__ndbc1b4c900ffe48d575b5da5.ResumeLayout(False)
         Me.__ndbc1b4c900ffe48d575b5da5.PerformLayout()
+        Me.m_OK_Button = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.m_OK_Button)
+        Me.m_BackgroundWorker = New System.ComponentModel.BackgroundWorker()
+        Me.m_Cancel_Button = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.m_Cancel_Button)
+        Me.m_equsharesORDINARYTextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_equsharesORDINARYTextBox)
+        Me.m_prefsharesORDINARYTextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_prefsharesORDINARYTextBox)
+        Me.m_equsharesORDINARYTREASURY_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_equsharesORDINARYTREASURY_TextBox)
+        Me.m_prefsharesORDINARYTREASURY_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_prefsharesORDINARYTREASURY_TextBox)
+        Me.m_equsharesPREFERENCETextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_equsharesPREFERENCETextBox)
+        Me.m_prefsharesPREFERENCETextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_prefsharesPREFERENCETextBox)
+        Me.m_equsharesPREFERENCETREASURY_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.m_equsharesPREFERENCETREASURY_TextBox)
+        Me.txtLine4Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine4Col1)
+        Me.txtLine5Col2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine5Col2)
+        Me.txtLine5Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine5Col1)
+        Me.txtLine6Col2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine6Col2)
+        Me.txtLine6Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine6Col1)
+        Me.txtLine7Col2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine7Col2)
+        Me.txtLine7Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine7Col1)
+        Me.txtLine8Col2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine8Col2)
+        Me.txtLine8Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine8Col1)
+        Me.txtLine9Col2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine9Col2)
+        Me.txtLine9Col1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine9Col1)
+        Me.txtTotalCol2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotalCol2)
+        Me.txtTotalCol1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotalCol1)
+        Me.BackgroundWorkercapitalDate = New System.ComponentModel.BackgroundWorker()
+        Me.txtVillaCount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtVillaCount)
+        Me.txtAubCount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAubCount)
+        Me.btnSpec_Note = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSpec_Note)
+        Me.btnBack = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnBack)
+        Me.__n4a64a107f0cb32536e5bce6c = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.__n4a64a107f0cb32536e5bce6c)
+        Me.__nddc33e37775dda87f02e504e = New System.ComponentModel.BackgroundWorker()
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents m_OK_Button As System.Windows.Forms.Button
+    Friend WithEvents m_BackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents m_Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents m_equsharesORDINARYTextBox As WebControl.WebTextBox
+    Friend WithEvents m_prefsharesORDINARYTextBox As WebControl.WebTextBox
+    Friend WithEvents m_equsharesORDINARYTREASURY_TextBox As WebControl.WebTextBox
+    Friend WithEvents m_prefsharesORDINARYTREASURY_TextBox As WebControl.WebTextBox
+    Friend WithEvents m_equsharesPREFERENCETextBox As WebControl.WebTextBox
+    Friend WithEvents m_prefsharesPREFERENCETextBox As WebControl.WebTextBox
+    Friend WithEvents m_equsharesPREFERENCETREASURY_TextBox As WebControl.WebTextBox
+    Friend WithEvents txtLine4Col1 As WebControl.WebTextBox
+    Friend WithEvents txtLine5Col2 As WebControl.WebTextBox
+    Friend WithEvents txtLine5Col1 As WebControl.WebTextBox
+    Friend WithEvents txtLine6Col2 As WebControl.WebTextBox
+    Friend WithEvents txtLine6Col1 As WebControl.WebTextBox
+    Friend WithEvents txtLine7Col2 As WebControl.WebTextBox
+    Friend WithEvents txtLine7Col1 As WebControl.WebTextBox
+    Friend WithEvents txtLine8Col2 As WebControl.WebTextBox
+    Friend WithEvents txtLine8Col1 As WebControl.WebTextBox
+    Friend WithEvents txtLine9Col2 As WebControl.WebTextBox
+    Friend WithEvents txtLine9Col1 As WebControl.WebTextBox
+    Friend WithEvents txtTotalCol2 As WebControl.WebTextBox
+    Friend WithEvents txtTotalCol1 As WebControl.WebTextBox
+    Friend WithEvents BackgroundWorkercapitalDate As System.ComponentModel.BackgroundWorker
+    Friend WithEvents txtVillaCount As WebControl.WebTextBox
+    Friend WithEvents txtAubCount As WebControl.WebTextBox
+    Friend WithEvents btnSpec_Note As System.Windows.Forms.Button
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents __n4a64a107f0cb32536e5bce6c As System.Windows.Forms.Button
+    Friend WithEvents __nddc33e37775dda87f02e504e As System.ComponentModel.BackgroundWorker
 End Class

@@ -866,13 +866,61 @@ Partial Class frm_SharePaymentDetail
         Me._GroupBox11.PerformLayout()
         Me._GroupBox10.ResumeLayout(False)
         Me._GroupBox10.PerformLayout()
+        Me.btnCalculate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnCalculate)
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSave)
+        Me.chkFullyPaid = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkFullyPaid)
+        Me.chkPartlyPaid = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkPartlyPaid)
+        Me.chkNotPaid = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkNotPaid)
+        Me.chkCashPayment = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCashPayment)
+        Me.chkChequePayment = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkChequePayment)
+        Me.dtpPaymentDueDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpPaymentDueDate)
+        Me.dtpPaymentDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpPaymentDate)
+        Me.dtpReceiptDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpReceiptDate)
+        Me.grdPayment = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdPayment)
+        Me.cmbNextPay = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbNextPay)
+        Me.btnBack = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnBack)
+        Me.btnNextRecord = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnNextRecord)
+        Me.btnOk = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnOk)
+        Me.chkitv1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkitv1)
+        Me.chkipev1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkipev1)
+        Me.chkirv1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkirv1)
+        Me.ChkAll = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.ChkAll)
+        Me.dgvNextPayment = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgvNextPayment)
+        Me.cboNextPayment = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboNextPayment)
+        Me.rdoAltNP_PayDate = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoAltNP_PayDate)
+        Me.rdoAltNP_PayFlagDate1 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoAltNP_PayFlagDate1)
+        Me.rdoAltNP_PayFlagDate2 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoAltNP_PayFlagDate2)
         Me.ResumeLayout(False)
 
     End Sub
 
     Friend WithEvents _GradientPanel1 As UIComponents.GradientPanel
     Friend WithEvents _btnInsertCMPNY As System.Windows.Forms.Button
-    Friend WithEvents _GroupBox3 As System.Windows.Forms.GroupBox
+    Friend _GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents _ChoiceSplit As System.Windows.Forms.CheckBox
     Friend WithEvents _ChoiceNoSplit As System.Windows.Forms.CheckBox
     Friend WithEvents _grdShareAllocation As GenericDataGridView.GenericDataGridView
@@ -888,30 +936,30 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents _GCTGCT_X002E_LabelCol As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _CNTXT_X002E_EndDate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _DelFlag As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents _Label4 As System.Windows.Forms.Label
+    Friend _GroupBox1 As System.Windows.Forms.GroupBox
+    Friend _Label4 As System.Windows.Forms.Label
     Friend WithEvents _lblShareholderIdentity As System.Windows.Forms.Label
     Friend WithEvents _GroupBox16 As System.Windows.Forms.GroupBox
-    Friend WithEvents _Label7 As System.Windows.Forms.Label
+    Friend _Label7 As System.Windows.Forms.Label
     Friend WithEvents _txtUnitPrice_X002E_Value As WebControl.WebTextBox
     Friend WithEvents _txtNoOfShares_X002E_Value As WebControl.WebTextBox
-    Friend WithEvents _Label6 As System.Windows.Forms.Label
-    Friend WithEvents _Label9 As System.Windows.Forms.Label
-    Friend WithEvents _Label5 As System.Windows.Forms.Label
+    Friend _Label6 As System.Windows.Forms.Label
+    Friend _Label9 As System.Windows.Forms.Label
+    Friend _Label5 As System.Windows.Forms.Label
     Friend WithEvents _GroupBox11 As System.Windows.Forms.GroupBox
     Friend WithEvents _ChoiceSharesAllotted As System.Windows.Forms.RadioButton
     Friend WithEvents _ChoiceConsiderationPayable As System.Windows.Forms.RadioButton
-    Friend WithEvents _Label2 As System.Windows.Forms.Label
-    Friend WithEvents _Label1 As System.Windows.Forms.Label
+    Friend _Label2 As System.Windows.Forms.Label
+    Friend _Label1 As System.Windows.Forms.Label
     Friend WithEvents _GroupBox10 As System.Windows.Forms.GroupBox
-    Friend WithEvents _Label11 As System.Windows.Forms.Label
-    Friend WithEvents _Label8 As System.Windows.Forms.Label
-    Friend WithEvents _Label14 As System.Windows.Forms.Label
+    Friend _Label11 As System.Windows.Forms.Label
+    Friend _Label8 As System.Windows.Forms.Label
+    Friend _Label14 As System.Windows.Forms.Label
     Friend WithEvents _Share_X002E_AllotmentDateFrom_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _Share_X002E_AllotmentDateTo_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _Label16 As System.Windows.Forms.Label
-    Friend WithEvents _Label17 As System.Windows.Forms.Label
-    Friend WithEvents _Label18 As System.Windows.Forms.Label
+    Friend _Label17 As System.Windows.Forms.Label
+    Friend _Label18 As System.Windows.Forms.Label
     Friend WithEvents chkShare_X002E_Issue_X002E_ChoiceIssued_X002E_Value As System.Windows.Forms.CheckBox
     Friend WithEvents _Share_X002E_AllotmentDate_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _chkShare_X002E_Public_X002E_Choice_X002E_Value As System.Windows.Forms.CheckBox
@@ -923,8 +971,32 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents _Label20 As System.Windows.Forms.Label
     Friend WithEvents _Label21 As System.Windows.Forms.Label
     Friend WithEvents _cboConsiderationType As WebControl.WebCombo
-    Friend WithEvents _Label3 As System.Windows.Forms.Label
+    Friend _Label3 As System.Windows.Forms.Label
     Friend WithEvents _btnClose As System.Windows.Forms.Button
-    Friend WithEvents _btnSave As System.Windows.Forms.Button
+    Friend _btnSave As System.Windows.Forms.Button
 
+    Friend WithEvents btnCalculate As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents chkFullyPaid As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPartlyPaid As System.Windows.Forms.CheckBox
+    Friend WithEvents chkNotPaid As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCashPayment As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChequePayment As System.Windows.Forms.CheckBox
+    Friend WithEvents dtpPaymentDueDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpPaymentDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpReceiptDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents grdPayment As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbNextPay As WebControl.WebCombo
+    Friend WithEvents btnBack As System.Windows.Forms.Button
+    Friend WithEvents btnNextRecord As System.Windows.Forms.Button
+    Friend WithEvents btnOk As System.Windows.Forms.Button
+    Friend WithEvents chkitv1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkipev1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkirv1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
+    Friend WithEvents dgvNextPayment As System.Windows.Forms.DataGridView
+    Friend WithEvents cboNextPayment As WebControl.WebCombo
+    Friend WithEvents rdoAltNP_PayDate As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoAltNP_PayFlagDate1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoAltNP_PayFlagDate2 As System.Windows.Forms.RadioButton
 End Class

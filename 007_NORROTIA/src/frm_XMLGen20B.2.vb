@@ -2171,8 +2171,55 @@ Partial Class frm_XMLGen20B
         CType(Me.DataGridView5, System.ComponentModel.ISupportInitialize).EndInit()
         ' The form is resumed last, without an immediate layout; it lays itself out when it is
         ' shown.
+        Me.DB_Save = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.DB_Save)
+        Me.atemp = New System.ComponentModel.BackgroundWorker()
+        Me.dg_categ = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dg_categ)
+        Me.txt_othrlinks = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othrlinks)
+        Me.chk_copyq1 = New CheckBox()
+        Me.Controls.Add(Me.chk_copyq1)
+        Me.btn_genlexcel = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_genlexcel)
+        Me.chk_dir = New CheckBox()
+        Me.Controls.Add(Me.chk_dir)
+        Me.chk_acs = New CheckBox()
+        Me.Controls.Add(Me.chk_acs)
+        Me.btn_btnupdateauditor = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_btnupdateauditor)
+        Me.dgrid_declare_as_promoter = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgrid_declare_as_promoter)
+        Me.dgrid_GDR_Florating = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgrid_GDR_Florating)
+        Me.btn_accptnote = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_accptnote)
+        Me.btn_Clear = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Clear)
+        Me.rb_Organi_Yes = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rb_Organi_Yes)
+        Me.rb_nubru_Yes = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rb_nubru_Yes)
+        Me.btn_Refresh = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Refresh)
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents DB_Save As System.Windows.Forms.Button
+    Friend WithEvents atemp As System.ComponentModel.BackgroundWorker
+    Friend WithEvents dg_categ As System.Windows.Forms.DataGridView
+    Friend WithEvents txt_othrlinks As WebControl.WebTextBox
+    Friend WithEvents chk_copyq1 As CheckBox
+    Friend WithEvents btn_genlexcel As System.Windows.Forms.Button
+    Friend WithEvents chk_dir As CheckBox
+    Friend WithEvents chk_acs As CheckBox
+    Friend WithEvents btn_btnupdateauditor As System.Windows.Forms.Button
+    Friend WithEvents dgrid_declare_as_promoter As System.Windows.Forms.DataGridView
+    Friend WithEvents dgrid_GDR_Florating As System.Windows.Forms.DataGridView
+    Friend WithEvents btn_accptnote As System.Windows.Forms.Button
+    Friend WithEvents btn_Clear As System.Windows.Forms.Button
+    Friend WithEvents rb_Organi_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents rb_nubru_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents btn_Refresh As System.Windows.Forms.Button
 End Class

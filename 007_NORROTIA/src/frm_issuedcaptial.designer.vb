@@ -1385,6 +1385,48 @@ Partial Class frm_issuedcaptial
         Me.GradientPanel1.PerformLayout()
         Me.GroupBox1.ResumeLayout(CType(resources.GetObject("GroupBox1.ResumeLayout"), Boolean))
         Me.ResumeLayout(CType(resources.GetObject("$this.ResumeLayout"), Boolean))
+        Me.shareallotfixbt = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.shareallotfixbt)
+        Me.shareallotexitbt = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.shareallotexitbt)
+        Me.cmdBuy = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdBuy)
+        Me.pn_txt_ControlExtract = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlExtract)
+        Me.pn_txt_ControlExpenditure = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlExpenditure)
+        Me.pn_txt_TransferesReserve = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_TransferesReserve)
+        Me.pn_txt_ControlSubscriptions = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlSubscriptions)
+        Me.pn_txt_Option1SubscriptionsNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1SubscriptionsNoOfShares)
+        Me.pn_txt_ControlPremiumReceived = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlPremiumReceived)
+        Me.pn_txt_Option1PremiumReceivedNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1PremiumReceivedNoOfShares)
+        Me.pn_txt_Option1PrivatePlacementExpenseNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1PrivatePlacementExpenseNoOfShares)
+        Me.pn_txt_OthersControl = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_OthersControl)
+        Me.pn_txt_BalanceasatPreviousYear = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_BalanceasatPreviousYear)
+        Me.cmb_TypeCategoriesColumnheader = New WebControl.WebComboBox()
+        Me.Controls.Add(Me.cmb_TypeCategoriesColumnheader)
 
     End Sub
+    Friend WithEvents shareallotfixbt As System.Windows.Forms.Button
+    Friend WithEvents shareallotexitbt As System.Windows.Forms.Button
+    Friend WithEvents cmdBuy As System.Windows.Forms.Button
+    Friend WithEvents pn_txt_ControlExtract As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlExpenditure As WebControl.WebTextBox
+    Friend WithEvents pn_txt_TransferesReserve As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlSubscriptions As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1SubscriptionsNoOfShares As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlPremiumReceived As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1PremiumReceivedNoOfShares As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1PrivatePlacementExpenseNoOfShares As WebControl.WebTextBox
+    Friend WithEvents pn_txt_OthersControl As WebControl.WebTextBox
+    Friend WithEvents pn_txt_BalanceasatPreviousYear As WebControl.WebTextBox
+    Friend WithEvents cmb_TypeCategoriesColumnheader As WebControl.WebComboBox
 End Class

@@ -1,4 +1,4 @@
-Partial Module modEnums
+Partial Public Module modEnums
     ''' <summary>
     ''' Enumerations used throughout the application for tree node kinds, edit form modes, mail
     ''' kinds, form operations, authentication types and operations, concern origins, export formats

@@ -1149,8 +1149,205 @@ Partial Public Class uc_MdiMain
         Me.Panel1.ResumeLayout(False)
         ' This control is resumed last, after every menu and container. By the time its next
         ' layout runs, all of its children are already configured and attached.
+        Me.mnut_CompanyMaster = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnut_CompanyMaster.Text = "Company Master"
+        Me.btn_Company = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Company.Text = "Company"
+        Me.btn_Designation = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Designation.Text = "Designation"
+        Me.btn_Director = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Director.Text = "Director"
+        Me.mnut_DirAdditional = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnut_DirAdditional.Text = "Dir Additional"
+        Me.btn_DirectorReg = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_DirectorReg.Text = "Director Reg"
+        Me.btn_Auditor = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Auditor.Text = "Auditor"
+        Me.btn_AccountType = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_AccountType.Text = "Account Type"
+        Me.FinancialTagging = New System.Windows.Forms.ToolStripMenuItem()
+        Me.FinancialTagging.Text = "Financial Tagging"
+        Me.AutofillMaster = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AutofillMaster.Text = "Autofill Master"
+        Me.ButtonFinancialParameter = New FormContCS.vButton()
+        Me.Controls.Add(Me.ButtonFinancialParameter)
+        Me.ButtonShareHolding = New FormContCS.vButton()
+        Me.Controls.Add(Me.ButtonShareHolding)
+        Me.btn_DetailswrtCompanies = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_DetailswrtCompanies.Text = "Detailswrt Companies"
+        Me.ButtonDetailProfitLoss = New FormContCS.vButton()
+        Me.Controls.Add(Me.ButtonDetailProfitLoss)
+        Me.btnAoc4New = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btnAoc4New.Text = "Aoc4New"
+        Me.mnu_XML_23ACANew = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_XML_23ACANew.Text = "XML 23ACANew"
+        Me.mnu_XmlGen = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_XmlGen.Text = "Xml Gen"
+        Me.btn_Form8 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Form8.Text = "Form8"
+        Me.btn_Form17 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Form17.Text = "Form17"
+        Me.btn_Form5 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Form5.Text = "Form5"
+        Me.btn_Form2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_Form2.Text = "Form2"
+        Me.btn_MGT_7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btn_MGT_7.Text = "MGT 7"
+        Me.CompanyMasterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CompanyMasterToolStripMenuItem.Text = "Company Master"
+        Me.MenuItemForm32 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemForm32.Text = "Form32"
+        Me.ToolStripForm32 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripForm32.Text = "Form32"
+        Me.MenuItemFormDPT_3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFormDPT_3.Text = "Form DPT 3"
+        Me.ToolStripFormDPT_3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripFormDPT_3.Text = "Form DPT 3"
+        Me.MenuItemFormADT_1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFormADT_1.Text = "Form ADT 1"
+        Me.ToolStripFormADT_1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripFormADT_1.Text = "Form ADT 1"
+        Me.MenuItemFormCHG_3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemFormCHG_3.Text = "Form CHG 3"
+        Me.ToolStripFormCHG_3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripFormCHG_3.Text = "Form CHG 3"
+        Me.MenuItem_FormMGT15 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem_FormMGT15.Text = "Form MGT15"
+        Me.MenuItem_Form28 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem_Form28.Text = "Form28"
+        Me.ToolStripForm28 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripForm28.Text = "Form28"
+        Me.MenuItem_Form29 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem_Form29.Text = "Form29"
+        Me.ToolStripForm29 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripForm29.Text = "Form29"
+        Me.MenuItem_Form18 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem_Form18.Text = "Form18"
+        Me.ToolStripForm18 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripForm18.Text = "Form18"
+        Me.MenuItemRegisterKmp_AnnualReturn = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemRegisterKmp_AnnualReturn.Text = "Register Kmp Annual Return"
+        Me.MenuItem_ChangeDetail = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItem_ChangeDetail.Text = "Change Detail"
+        Me.MenuItemRegistrationDetailsOfMBP = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemRegistrationDetailsOfMBP.Text = "Registration Details Of MBP"
+        Me.MenuItemMBPRegister = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemMBPRegister.Text = "MBPRegister"
+        Me.MenuItemRegistrationOfMRP3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemRegistrationOfMRP3.Text = "Registration Of MRP3"
+        Me.menu_Authorisedcapital = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_Authorisedcapital.Text = "Authorisedcapital"
+        Me.menu_issuedcapital = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_issuedcapital.Text = "issuedcapital"
+        Me.menu_PaidUpShareCapital = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_PaidUpShareCapital.Text = "Paid Up Share Capital"
+        Me.menu_ApplicationMaster = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_ApplicationMaster.Text = "Application Master"
+        Me.menu_ShareAllotmentList = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_ShareAllotmentList.Text = "Share Allotment List"
+        Me.menu_LedgerFolio = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_LedgerFolio.Text = "Ledger Folio"
+        Me.menu_SharePaymentDetail = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_SharePaymentDetail.Text = "Share Payment Detail"
+        Me.menu_Transfershare = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_Transfershare.Text = "Transfershare"
+        Me.mnuItm_ImportMGT7_Aoc4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItm_ImportMGT7_Aoc4.Text = "Import MGT7 Aoc4"
+        Me.mnuItem_selctMulti_MGT7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItem_selctMulti_MGT7.Text = "selct Multi MGT7"
+        Me.mnuItem_UpdateDSC = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItem_UpdateDSC.Text = "Update DSC"
+        Me.DeleteFinancialMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeleteFinancialMenuItem.Text = "Delete Financial"
+        Me.SetPeriodsMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SetPeriodsMenuItem.Text = "Set Periods"
+        Me.setMBP1Printdate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.setMBP1Printdate.Text = "set MBP1Printdate"
+        Me.MenuItemWrdAutomation = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuItemWrdAutomation.Text = "Wrd Automation"
+        Me.mnuItem_opXBRL = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItem_opXBRL.Text = "op XBRL"
+        Me.menu_SupportManual = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_SupportManual.Text = "Support Manual"
+        Me.menu_Support = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menu_Support.Text = "Support"
+        Me.BTN_INV_VIWER = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BTN_INV_VIWER.Text = "INV VIWER"
+        Me.BTN_XBRL_UP = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BTN_XBRL_UP.Text = "XBRL UP"
+        Me.highlights = New System.Windows.Forms.ToolStripMenuItem()
+        Me.highlights.Text = "highlights"
+        Me.copyright = New System.Windows.Forms.ToolStripMenuItem()
+        Me.copyright.Text = "copyright"
+        Me.ContextMenuStrip = New System.Windows.Forms.ContextMenuStrip(Me.xbs)
+        Me.ContextMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnut_CompanyMaster, Me.btn_Company, Me.btn_Designation, Me.btn_Director, Me.mnut_DirAdditional, Me.btn_DirectorReg, Me.btn_Auditor, Me.btn_AccountType, Me.FinancialTagging, Me.AutofillMaster, Me.btn_DetailswrtCompanies, Me.btnAoc4New, Me.mnu_XML_23ACANew, Me.mnu_XmlGen, Me.btn_Form8, Me.btn_Form17, Me.btn_Form5, Me.btn_Form2, Me.btn_MGT_7, Me.CompanyMasterToolStripMenuItem, Me.MenuItemForm32, Me.ToolStripForm32, Me.MenuItemFormDPT_3, Me.ToolStripFormDPT_3, Me.MenuItemFormADT_1, Me.ToolStripFormADT_1, Me.MenuItemFormCHG_3, Me.ToolStripFormCHG_3, Me.MenuItem_FormMGT15, Me.MenuItem_Form28, Me.ToolStripForm28, Me.MenuItem_Form29, Me.ToolStripForm29, Me.MenuItem_Form18, Me.ToolStripForm18, Me.MenuItemRegisterKmp_AnnualReturn, Me.MenuItem_ChangeDetail, Me.MenuItemRegistrationDetailsOfMBP, Me.MenuItemMBPRegister, Me.MenuItemRegistrationOfMRP3, Me.menu_Authorisedcapital, Me.menu_issuedcapital, Me.menu_PaidUpShareCapital, Me.menu_ApplicationMaster, Me.menu_ShareAllotmentList, Me.menu_LedgerFolio, Me.menu_SharePaymentDetail, Me.menu_Transfershare, Me.mnuItm_ImportMGT7_Aoc4, Me.mnuItem_selctMulti_MGT7, Me.mnuItem_UpdateDSC, Me.DeleteFinancialMenuItem, Me.SetPeriodsMenuItem, Me.setMBP1Printdate, Me.MenuItemWrdAutomation, Me.mnuItem_opXBRL, Me.menu_SupportManual, Me.menu_Support, Me.BTN_INV_VIWER, Me.BTN_XBRL_UP, Me.highlights, Me.copyright})
         Me.ResumeLayout(False)
 
     End Sub
 
+    Friend WithEvents mnut_CompanyMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Company As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Designation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Director As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnut_DirAdditional As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_DirectorReg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Auditor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_AccountType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FinancialTagging As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutofillMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonFinancialParameter As FormContCS.vButton
+    Friend WithEvents ButtonShareHolding As FormContCS.vButton
+    Friend WithEvents btn_DetailswrtCompanies As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonDetailProfitLoss As FormContCS.vButton
+    Friend WithEvents btnAoc4New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_XML_23ACANew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_XmlGen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Form8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Form17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Form5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_Form2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btn_MGT_7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompanyMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemForm32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripForm32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFormDPT_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripFormDPT_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFormADT_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripFormADT_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemFormCHG_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripFormCHG_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_FormMGT15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Form28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripForm28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Form29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripForm29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Form18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripForm18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemRegisterKmp_AnnualReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_ChangeDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemRegistrationDetailsOfMBP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemMBPRegister As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemRegistrationOfMRP3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_Authorisedcapital As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_issuedcapital As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_PaidUpShareCapital As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_ApplicationMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_ShareAllotmentList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_LedgerFolio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_SharePaymentDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_Transfershare As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItm_ImportMGT7_Aoc4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem_selctMulti_MGT7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem_UpdateDSC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteFinancialMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetPeriodsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents setMBP1Printdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItemWrdAutomation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItem_opXBRL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_SupportManual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menu_Support As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTN_INV_VIWER As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTN_XBRL_UP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents highlights As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents copyright As System.Windows.Forms.ToolStripMenuItem
 End Class

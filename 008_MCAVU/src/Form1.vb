@@ -20,7 +20,7 @@ Public Class Form1
     Dim IsSucc7 As Boolean = False
     Dim IsSucc8 As Boolean = False
     Dim extensions As List(Of IExtension)
-    Dim DownLoadPath As String = "http://liveupdate.example/LiveUpdate/MCAOnline/"
+    Dim DownLoadPath As String = My.Settings.DownLoadPath
     Dim DestiPath As String = Application.StartupPath & "\23ACTempVideo\"
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
@@ -164,7 +164,7 @@ Public Class Form1
         Dim outputStream As System.IO.FileStream
         Dim readSize As Integer
 
-        Dim baseDir As String = Path.GetFullPath(InstallDir).TrimEnd("\"c) & "\"
+        Dim baseDir As String = Path.GetFullPath(InstallDir).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
         Dim zipFile As New Web.Ziper.Zip.WebZipFile(tempFile)
         For Each item As Web.Ziper.Zip.WebZipEntry In zipFile
 
@@ -177,7 +177,7 @@ Public Class Form1
 
                 inputStream = zipFile.GetInputStream(item)
 
-                outputStream = File.OpenWrite(targetPath)
+                outputStream = File.Create(targetPath)
                 Do
 
                     readSize = inputStream.Read(buffer, 0, bufferSize)
@@ -347,7 +347,7 @@ Public Class Form1
         Try
             Dim downloadurl As String = ""
             Dim Destpath As String = ""
-            downloadurl = "http://liveupdate.example/LiveUpdate/MCAOnline/23AcVideoUpdate.xml"
+            downloadurl = DownLoadPath & "23AcVideoUpdate.xml"
             Try
                 If Not IO.Directory.Exists(Application.StartupPath & "\23ACTempVideo") Then
                     IO.Directory.CreateDirectory(Application.StartupPath & "\23ACTempVideo")

@@ -15,8 +15,9 @@ namespace LogOffCAXBRL
             Thread.Sleep(1500);
             Process p = new Process();
 
-            // StartupPath ends without a backslash, so one is added before the file name.
-            p.StartInfo.FileName = Application.StartupPath + @"\NORROTIA.exe";
+            // StartupPath ends without a separator, so one (a backslash on Windows) is added before
+            // the file name.
+            p.StartInfo.FileName = Application.StartupPath + System.IO.Path.DirectorySeparatorChar + "NORROTIA.exe";
             p.StartInfo.WindowStyle = ProcessWindowStyle.Normal;
 
             // Main returns without waiting for the started process to finish.

@@ -39,6 +39,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8023/LiveUpdate/MCAOnline/")>  _
+        Public ReadOnly Property DownLoadPath() As String
+            Get
+                Return CType(Me("DownLoadPath"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -45,14 +45,14 @@ Namespace Globals
 
         Friend ReadOnly Property _Select() As Global.System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.dx(4139), resourceCulture)
+                Dim obj As Object = Nothing ' no .resx ships with the project: the button shows its text only
                 Return CType(obj, Global.System.Drawing.Bitmap)
             End Get
         End Property
 
         Friend ReadOnly Property close() As Global.System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(StringTable.dx(4154), resourceCulture)
+                Dim obj As Object = Nothing ' no .resx ships with the project: the button shows its text only
                 Return CType(obj, Global.System.Drawing.Bitmap)
             End Get
         End Property

@@ -36,7 +36,7 @@ Module AppOptions
 End Module
 
 
-Module ShellHelper
+Partial Module ShellHelper
     Private _text1 As String
     Private _text2 As String
     Private _text3 As String
@@ -44,10 +44,10 @@ Module ShellHelper
     Private _text5 As String
     Private _text6 As String
     ''' <summary>
-    ''' The object is created late-bound from a class ID, so an unregistered class makes module
-    ''' initialization fail.
+    ''' There is no COM here: the Scripting stand-in's class is made directly instead of from its
+    ''' (hidden) class ID.
     ''' </summary>
-    Private _fileSystem As Scripting.FileSystemObject = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(New Guid(StringTable.dx(709)))), Scripting.FileSystemObject)
+    Private _fileSystem As Scripting.FileSystemObject = New Scripting.FileSystemObject()
     Private _text7 As String
     Private _text8 As String
     Private _text9 As String

@@ -1,7 +1,7 @@
 Option Compare Text
 Imports System.ComponentModel
 Namespace Brasatia.Web.WebUtil23AC
-Partial Class WebTextBox
+Partial Public Class WebTextBox
     ''' <summary>
     ''' The balloon tooltip that the ToolTip* property setters forward their values to. Leave and
     ''' MouseDown destroy it, and BaloonToolTip can replace it, after which later setters reach the
