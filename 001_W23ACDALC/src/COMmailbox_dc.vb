@@ -124,7 +124,7 @@ Public Class ComDetailMaster
         Dim CorpId As Integer
         Dim Regadd As Address
         Dim corpadd As Address
-        Dim CompanyMaster As CompanyMaster
+        Dim CompanyMaster As W23ACEntity.CompanyMaster
         Dim CompanyCorp As CompanyCorpoffAdd
         Dim CompanyReg As CompanyRegoffAdd
         ' Starts False and becomes True in Finally on the rollback path, so a True result means
@@ -257,7 +257,7 @@ Public Class ComDetailMaster
     Public Function Update(ByVal alist_Company As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim conn As ConClass = New ConClass(_constr)
         Dim com As OleDbCommand
-        Dim CompanyMaster As CompanyMaster
+        Dim CompanyMaster As W23ACEntity.CompanyMaster
         Dim Regadd As Address
         Dim corpadd As Address
         Dim Trno As Boolean = False

@@ -426,3 +426,18 @@ Friend NotInheritable Class AdminCCPromoterHoldingInd
         Public Const fyear As String = "fyear"
     End Class
 End Class
+
+Friend NotInheritable Class Constants
+    Public Const LNG_ZERO As Long = 0
+    Public Const f_Zero As Double = 0
+    Public Const BOL_TRUE As Boolean = True
+    Public Const DBEXT As String = ".mdb"
+    Public Const DSN As String = "Admin"
+End Class
+
+Friend Module DalcConstants2
+    ' User name handed to ConClass.CreateAccessConnection by ComDetailMaster
+    Public Const Dbtype As String = "Admin"
+    ' Promoter rows of Form 1A
+    Public Const Form1A_Promoter As String = "select * from Form1A_Promoters"
+End Module

@@ -80,7 +80,7 @@ Public Class FootNote_DALC
                             ' Items flagged 'Y' are deleted, items with ID 0 are inserted, and any
                             ' other ID is updated. A delete matches the item's ID against FlagN1,
                             ' not against an ID column.
-                            If objf_footnote_Info.DelFlag = "Y"c Then
+                            If objf_footnote_Info.DelFlag.ToString = "Y" Then
                                 objcmd = New OleDbCommand
                                 objcmd.CommandType = CommandType.Text
 

@@ -141,7 +141,7 @@ namespace WebUtilCs
             
 
             byte[] paddedSig = new byte[csize];
-            Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
+            Array.Copy(signedBytes, 0, paddedSig, 0, signedBytes.Length);
 
             PdfDictionary dic2 = new PdfDictionary();
             dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));
@@ -239,7 +239,7 @@ namespace WebUtilCs
 
 
                     byte[] paddedSig = new byte[csize];
-                    Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
+                    Array.Copy(signedBytes, 0, paddedSig, 0, signedBytes.Length);
 
                     PdfDictionary dic2 = new PdfDictionary();
                     dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));
@@ -378,7 +378,7 @@ namespace WebUtilCs
 
                 Application.DoEvents();
                 byte[] paddedSig = new byte[csize];
-                Array.Copy(signedBytes, 0, paddedSig, 4, signedBytes.Length);
+                Array.Copy(signedBytes, 0, paddedSig, 0, signedBytes.Length);
 
                 PdfDictionary dic2 = new PdfDictionary();
                 dic2.Put(PdfName.Contents, new PdfString(paddedSig).SetHexWriting(true));

@@ -716,6 +716,7 @@ Partial Class FORMDPT_3
         Me.Controls.Add(Me.txtasof9)
         Me.__n1d2e36c0b4cdd850e7b387b3 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__n1d2e36c0b4cdd850e7b387b3)
+        Me.resdil = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
     End Sub
 End Class

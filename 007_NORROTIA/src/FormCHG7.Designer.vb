@@ -576,6 +576,8 @@
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.validation = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.validation)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

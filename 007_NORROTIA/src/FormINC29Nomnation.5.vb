@@ -75,7 +75,7 @@ Partial Public Class FormINC29Nomnation
     ''' Turns a stored key back into its display title. A key not listed, such as "0", gives an
     ''' empty string.
     ''' </summary>
-    Private Function convertCboName2(ByVal dataKey As String) As String Handles btnNAME2.Click
+    Private Function convertCboName2(ByVal dataKey As String) As String
         Dim titleNameName As String = ""
         Select Case dataKey
             Case "MR"
@@ -93,7 +93,7 @@ Partial Public Class FormINC29Nomnation
     ''' This is the reverse of AddNameDirectors for every key except "0". "MISS" is not handled here
     ''' and gives an empty string.
     ''' </summary>
-    Private Function convertCboName1(ByVal dataKey As String) As String Handles btnNAME1.Click
+    Private Function convertCboName1(ByVal dataKey As String) As String
         Dim titleNameName As String = ""
         Select Case dataKey
             Case "70000"

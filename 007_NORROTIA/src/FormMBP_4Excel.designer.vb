@@ -353,6 +353,10 @@ Partial Class FormMBP_4Excel
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.axFrameDoc4 = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.axFrameDoc4)
+        Me.axFGK = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.axFGK)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -417,6 +417,8 @@ Partial Class FormSHEX_10
         CType(Me.AxFramerControl4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.fileSHEX_0 = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.fileSHEX_0)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

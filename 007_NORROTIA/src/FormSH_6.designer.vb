@@ -517,6 +517,7 @@ Partial Class FormSH_6
         Me.ContextMenuStrip1.ResumeLayout(False)
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me._result = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -405,6 +405,7 @@ Partial Class FormSH_6_Excel
         CType(Me.frmWorksheet4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.TabPage = New System.Windows.Forms.TabPage()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

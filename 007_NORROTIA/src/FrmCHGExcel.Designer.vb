@@ -401,6 +401,8 @@ Partial Class FrmCHGExcel
         CType(Me.NrtfTreeDoc3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.docTarget = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.docTarget)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

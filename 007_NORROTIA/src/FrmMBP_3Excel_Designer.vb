@@ -405,6 +405,8 @@ Partial Class FrmMBP_3Excel
         CType(Me.AxFramerControl3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox5.ResumeLayout(False)
         Me.GroupBox5.PerformLayout()
+        Me.V_webFramcont = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.V_webFramcont)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

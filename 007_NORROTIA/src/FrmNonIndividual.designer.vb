@@ -693,6 +693,8 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.btnDeleteSubscr)
         Me.btnGetCINDetails = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnGetCINDetails)
+        Me.lvi = New System.Windows.Forms.ListViewItem()
+        Me.Controls.Add(Me.lvi)
         Me.ResumeLayout(False)
     End Sub
 End Class

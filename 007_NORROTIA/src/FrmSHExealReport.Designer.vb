@@ -423,6 +423,9 @@ Partial Class FrmSHExealReport
         CType(Me.tbDoc2_OCX, System.ComponentModel.ISupportInitialize).EndInit()
         Me.tbDoc3.ResumeLayout(False)
         CType(Me.tbDoc3_OCX, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.DSO = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.DSO)
+        Me.Tab_doc_1 = New System.Windows.Forms.TabPage()
         Me.ResumeLayout(False)
 
     End Sub

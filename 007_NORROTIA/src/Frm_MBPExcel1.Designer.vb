@@ -402,6 +402,10 @@ Partial Class Frm_MBPExcel1
         CType(Me.AxFramerControl2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.tbDoc4.ResumeLayout(False)
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.AxFramerControl5 = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.AxFramerControl5)
+        Me.framer = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.framer)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

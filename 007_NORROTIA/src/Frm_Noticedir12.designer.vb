@@ -236,6 +236,10 @@ Partial Class frm_Noticedir12
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.cmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb)
+        Me.acmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.acmb)
         Me.ResumeLayout(False)
 
     End Sub

@@ -21,7 +21,7 @@ Partial Public Class Frm_ShareCapital_MGT_7
         al_FormMGT7 = FormMGT7list
     End Sub
 
-    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, btn_Close.Click, bgw_Load.DoWork
+    Private Sub Form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown, btn_Close.Click
         ' The key code becomes a character and is compared with ChrW(Keys.Escape), code 27; any
         ' other key falls through and nothing happens.
         Select Case Chr(e.KeyCode)

@@ -236,6 +236,8 @@ Partial Class Frm_appAuditor
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tempwcm = New WebControl.WebCombo()
+        Me.Controls.Add(Me.tempwcm)
         Me.ResumeLayout(False)
 
     End Sub

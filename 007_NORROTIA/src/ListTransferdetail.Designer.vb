@@ -228,6 +228,13 @@ Partial Class ListTransferdetail
         Me.Name = "ListTransferdetail"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Share Transfer Report"
+        Me.Id = New System.Windows.Forms.ColumnHeader()
+        Me.Sharectaegory = New System.Windows.Forms.ColumnHeader()
+        Me.shreMemName = New System.Windows.Forms.ColumnHeader()
+        Me.TranferA = New System.Windows.Forms.ColumnHeader()
+        Me.TransferAmt = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -313,6 +313,8 @@ Partial Class LoadAllCompany
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
         CType(Me.gdv_dirDetails, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._gridRow = New System.Windows.Forms.DataGridViewRow()
+        Me.Controls.Add(Me._gridRow)
         Me.ResumeLayout(False)
 
     End Sub

@@ -234,6 +234,10 @@ Partial Class frm_ACCADT
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.cobtext = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cobtext)
+        Me.Tempvalue2 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Tempvalue2)
         Me.ResumeLayout(False)
 
     End Sub

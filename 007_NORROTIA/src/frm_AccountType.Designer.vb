@@ -691,6 +691,7 @@ Partial Class frm_AccountType
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.mdr = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
 
     End Sub

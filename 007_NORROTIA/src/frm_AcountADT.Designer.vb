@@ -236,6 +236,14 @@ Partial Class frm_AcountADT
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.txt = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt)
+        Me.wbcmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wbcmb)
+        Me.dtp = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp)
+        Me.wbcmbdt = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wbcmbdt)
         Me.ResumeLayout(False)
 
     End Sub

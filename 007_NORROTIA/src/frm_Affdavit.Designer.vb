@@ -236,6 +236,10 @@ Partial Class frm_Affdavit
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.txtbox = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtbox)
+        Me.s_Dtpicker = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.s_Dtpicker)
         Me.ResumeLayout(False)
 
     End Sub

@@ -246,6 +246,14 @@ Partial Class frm_Appointmentdir12
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.txtdata = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtdata)
+        Me.tmpcmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.tmpcmb)
+        Me.cmbdata = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbdata)
+        Me.dtpdata = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpdata)
         Me.ResumeLayout(False)
 
     End Sub

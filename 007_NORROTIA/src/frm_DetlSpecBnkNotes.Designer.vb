@@ -908,6 +908,7 @@ Partial Class frm_DetlSpecBnkNotes
         Me.GradientPanel2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
+        Me.ResDialog = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
 
     End Sub

@@ -176,7 +176,7 @@ Partial Public Class frm_FinancialTagging
     ''' Runs when the tree loses focus and clears rows the same way as jbo, but its filter also
     ''' includes izt. Afterwards it calls jbv with the node instead of emptying cells.
     ''' </summary>
-    Private Sub jbt(ByVal node As AdvancedDataGridView.TreeGridNode) Handles Tree_TamplateLabel.Leave
+    Private Sub jbt(ByVal node As AdvancedDataGridView.TreeGridNode)
         Try
             If Not jad Is Nothing AndAlso Not jad.Tables(A.k.sj(501650)) Is Nothing Then
                 Dim row As Data.DataRow
@@ -199,7 +199,7 @@ Partial Public Class frm_FinancialTagging
     ''' Clears rows the same way as jbt, but the filter uses izu, and jbw is called with the node
     ''' once the rows are written.
     ''' </summary>
-    Private Sub jbu(ByVal node As AdvancedDataGridView.TreeGridNode) Handles btn_Untag.Click
+    Private Sub jbu(ByVal node As AdvancedDataGridView.TreeGridNode)
         Try
             If Not jad Is Nothing AndAlso Not jad.Tables(A.k.sj(501650)) Is Nothing Then
                 Dim row As Data.DataRow

@@ -255,7 +255,7 @@ Partial Public Class frm_FinancialTagging
     ''' and none goes through findCode. The second block depends on the total that the first block
     ''' has just written.
     ''' </summary>
-    Private Sub saveValues2(ByVal e As TreeGridNode) Handles saveNodeSource.Click
+    Private Sub saveValues2(ByVal e As TreeGridNode)
 
         Dim dtoFintag As New W23ACBLL.FinancialTag_BLL
         Dim error1 As BrasatiaException.BrasatiaException

@@ -37,7 +37,7 @@ Partial Public Class frm_FinancialTagging
 #End Region
 #Region "Button Type Tagging"
     '----------------Add in New Structure            
-    Private Sub btn_AddStructure_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double) Handles btn_AddStructure.Click
+    Private Sub btn_AddStructure_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double)
         ' Recomputes one parent total from three child rows and adds the _amount_current and
         ' _amount_prior arguments on top. It writes the results into the parent row and adds
         ' records for both years plus up to two tag IDs. Insert at the end runs even when no
@@ -161,7 +161,7 @@ Partial Public Class frm_FinancialTagging
     ''' matters: the second total reads the cells the first section has just written. Both sections
     ''' add to the same obj_tag, and Insert runs once at the end.
     ''' </summary>
-    Private Sub btn_RevenueRes_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double) Handles btn_RevenueRes.Click
+    Private Sub btn_RevenueRes_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double)
         Dim obj_tag As New FinancialTag_BLL
         Dim tagValueID_1, tagValueID_2 As Integer
         Dim str_selectedRoleName As String
@@ -341,7 +341,7 @@ Partial Public Class frm_FinancialTagging
     ''' parent row and adds the current-year, prior-year and tag ID records. Its structure matches
     ''' btn_AddStructure_Click, except that no amount arguments are added to the sum.
     ''' </summary>
-    Private Sub btn_KeyFinData_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double) Handles btn_KeyFinData.Click
+    Private Sub btn_KeyFinData_Click(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal _amount_current As Double, ByVal _amount_prior As Double)
         Dim obj_tag As New FinancialTag_BLL
         Dim tagValueID_1, tagValueID_2 As Integer
         Dim str_selectedRoleName As String

@@ -34,7 +34,7 @@ Partial Public Class frm_FinancialTagging
     ''' calls itself on e.Parent with isExpand True. The change applied to Col_Amt0 is prevval minus
     ''' oldval, and the change applied to Col_Amt1 is currval minus newval.
     ''' </summary>
-    Private Sub expandParentStatutory(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal prevval As Double, ByVal currval As Double, ByVal oldval As Double, ByVal newval As Double, Optional ByVal isExpand As Boolean = False) Handles cmb_tagtype.SelectedIndexChanged, grd_statutory.CellDoubleClick
+    Private Sub expandParentStatutory(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal prevval As Double, ByVal currval As Double, ByVal oldval As Double, ByVal newval As Double, Optional ByVal isExpand As Boolean = False)
         Dim ischeck As Boolean = True
         Dim oldID As Integer = 0
         Dim currID As Integer = 0

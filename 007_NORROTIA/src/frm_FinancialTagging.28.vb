@@ -55,7 +55,7 @@ Partial Public Class frm_FinancialTagging
 
 #Region "Functions"
 
-    Private Sub SaveFinancialTag()
+    Private Sub SaveFinancialTagRows() ' second piece of SaveFinancialTag (the Function in piece 6 keeps the name)
 
         ' DoEvents lets the wait window paint before the long work below runs on the UI thread.
         winWait = New frm_wait

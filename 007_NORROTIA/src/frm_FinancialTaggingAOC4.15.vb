@@ -75,7 +75,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' "" before CStr turns an empty or DBNull cell into an empty string before it reaches
     ''' aasu.
     ''' </summary>
-    Private Sub mox(node As AdvancedDataGridView.TreeGridNode) Handles Button17.Click
+    Private Sub mox(node As AdvancedDataGridView.TreeGridNode)
         With mms
             .Data_finTag.ID = 1
             .Data_finTag.Amount = aasu(CStr(node.Cells(GenAmount29).Value & ""))

@@ -36,7 +36,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' <summary>
     ''' Stores the ESG total as the entity total row plus the amounts passed in, for both years.
     ''' </summary>
-    Private Sub saveData(ByVal p_node As AdvancedDataGridView.TreeGridNode, ByVal p_CYAmount As Double, ByVal p_PYAmount As Double) Handles btnSaveESG.Click
+    Private Sub saveData(ByVal p_node As AdvancedDataGridView.TreeGridNode, ByVal p_CYAmount As Double, ByVal p_PYAmount As Double)
         Dim objBLL As New W23ACBLL.FinancialTag_BLL
         Dim l_nodeFinTag As AdvancedDataGridView.TreeGridNode
         Dim l_ParentId As Integer = 0
@@ -209,7 +209,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' Sets the gross GHG emissions row to the sum of the three scope rows for each year, then
     ''' stores both years and the parent links.
     ''' </summary>
-    Private Sub SaveData_E(ByVal p_node As AdvancedDataGridView.TreeGridNode) Handles btnSaveEnvironment.Click
+    Private Sub SaveData_E(ByVal p_node As AdvancedDataGridView.TreeGridNode)
         Dim objBLL As New W23ACBLL.FinancialTag_BLL
         Dim l_nodeFinTag As AdvancedDataGridView.TreeGridNode
         Dim l_ParentId As Integer = 0

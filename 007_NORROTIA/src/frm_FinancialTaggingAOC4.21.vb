@@ -52,7 +52,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' Saves CYEAR rows. The values i, o, p and v are only combined into the FlagN1 values of the
     ''' note links and are never adjusted here.
     ''' </summary>
-    Private Sub SaveElementAOC41_L(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal i As Double, ByVal o As Double, ByVal p As Double, ByVal v As Double) Handles btnSaveAOC41_L.Click
+    Private Sub SaveElementAOC41_L(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal i As Double, ByVal o As Double, ByVal p As Double, ByVal v As Double)
 
         Dim lbl As Boolean
 
@@ -190,7 +190,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' Saves PYEAR rows in the same way as SaveElementAOC41_L. Before the note links are written,
     ''' it also reconciles each running total against its note sum.
     ''' </summary>
-    Private Sub SaveElementAOC41_P(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal i As Double, ByVal o As Double, ByVal p As Double, ByVal v As Double) Handles btnSaveAOC41_P.Click
+    Private Sub SaveElementAOC41_P(ByVal e As AdvancedDataGridView.TreeGridNode, ByVal i As Double, ByVal o As Double, ByVal p As Double, ByVal v As Double)
 
         Dim lbl As Boolean
 

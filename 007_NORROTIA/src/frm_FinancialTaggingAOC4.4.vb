@@ -115,7 +115,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
-    Private Sub cmb_tagtype_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_tagtype.SelectedIndexChanged
+    Private Sub cmb_tagtype_SelectedIndexChanged_LoadTree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_tagtype.SelectedIndexChanged
         load_treeview()
     End Sub
 

@@ -243,7 +243,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' <summary>
     ''' A single click and a double click on the grid both lead to mpd.
     ''' </summary>
-    Private Sub FpSpread1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles __n4d7b3ef7300acf70c892d832.CellDoubleClick, __n4d7b3ef7300acf70c892d832.CellMouseClick
+    Private Sub FpSpread1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles __n4d7b3ef7300acf70c892d832.CellDoubleClick
         mpd()
     End Sub
 

@@ -173,6 +173,10 @@ Partial Class frm_Form18_NewOrUpdate
         Me.Text = "frm_Form18_NewOrUpdate"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ID = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
         Me.ResumeLayout(False)
 
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class frm_Form2
     ''' is rejected; after "ABCDE7", letters are accepted again. Any other character is suppressed
     ''' by setting Handled to True.
     ''' </summary>
-    Private Sub Form_KeyPress(ByVal e As System.Object, ByVal i As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress, ButtonKeyCheck.Click, PanelKeyCheck.MouseDoubleClick, TextBox1258.KeyPress
+    Private Sub Form_KeyPress(ByVal e As System.Object, ByVal i As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress, ButtonKeyCheck.Click, TextBox1258.KeyPress
         If TextBox1258.Text.Length = 5 Then
             If Asc(i.KeyChar) > 47 And Asc(i.KeyChar) < 58 Then
                 i.Handled = False

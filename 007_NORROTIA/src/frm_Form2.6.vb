@@ -332,7 +332,7 @@ Partial Public Class frm_Form2
     ''' releases the object, and only then calls BindDataToControl. After this runs, Form2_BLLObj is
     ''' Nothing, so the grid readers cannot run until a new instance is assigned.
     ''' </summary>
-    Private Sub GetData_Form2(ByVal iRowID As Integer) Handles Me.KeyDown, btn_Form2_Edit.Click, grid_Form2_Cash.MouseDoubleClick, txtWhole_Time_Director.KeyPress
+    Private Sub GetData_Form2(ByVal iRowID As Integer)
         '--set obj
         Form2_BLLObj = New W23ACBLL.Form2_BLL
         '--get data of that object

@@ -162,6 +162,9 @@ Partial Class frm_Form2_NewOrUpdate
         Me.Text = "frm_Form2_NewOrUpdate"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ID = New System.Windows.Forms.ColumnHeader()
         Me.ResumeLayout(False)
 
     End Sub

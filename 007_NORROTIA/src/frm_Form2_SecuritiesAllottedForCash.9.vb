@@ -104,7 +104,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
     ''' Filters keystrokes for __n452ba1ddef80246c48be7690. Setting Handled to True discards the
     ''' key, and False lets it reach the box.
     ''' </summary>
-    Private Sub lbr(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyDown, __n9d1e0e2d9459d06523ad13e2.Click, __n452ba1ddef80246c48be7690.KeyPress
+    Private Sub lbr(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles __n9d1e0e2d9459d06523ad13e2.Click, __n452ba1ddef80246c48be7690.KeyPress
         ' The test sees the text before the pressed key lands. An empty box accepts only codes 49
         ' to 57 (1 to 9); a non-empty one accepts 48 to 57 (0 to 9). So typing 0 first is refused,
         ' while 1, 0, 5 gives 105.

@@ -175,6 +175,11 @@ Partial Class frm_Form8_NewOrUpdate
         Me.Text = "FORM 8 LIST"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
+        Me.ID = New System.Windows.Forms.ColumnHeader()
         Me.ResumeLayout(False)
 
     End Sub

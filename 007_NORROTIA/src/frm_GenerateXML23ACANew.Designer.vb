@@ -591,6 +591,7 @@ Partial Class frm_GenerateXML23ACANew
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.gdv_23ACA, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.dlgResult = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
 
     End Sub

@@ -396,7 +396,7 @@ Partial Public Class frm_GenerateXmlNew
 
     End Sub
 
-    Private Sub fillcombo(ByVal thislbl As System.Windows.Forms.Label, ByRef thiscbo As WebControl.WebCombo)
+    Private Sub fillcomboValues(ByVal thislbl As System.Windows.Forms.Label, ByRef thiscbo As WebControl.WebCombo)
 
         If Not (selected_ds Is Nothing) Then
             If Not (selected_ds.Tables("values") Is Nothing) Then

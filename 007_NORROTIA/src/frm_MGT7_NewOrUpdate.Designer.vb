@@ -164,6 +164,10 @@ Partial Class frm_MGT7_NewOrUpdate
         Me.Text = "Form-23AC MGT-7"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.lvt = New System.Windows.Forms.ListViewItem()
+        Me.Controls.Add(Me.lvt)
+        Me.lvs = New System.Windows.Forms.ListViewItem.ListViewSubItem()
+        Me.Controls.Add(Me.lvs)
         Me.ResumeLayout(False)
 
     End Sub

@@ -297,6 +297,11 @@ Partial Class frm_SelectResolution
         Me.Text = "frm_SelectResolution"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader()
+        Me.TypeId = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
         Me.ResumeLayout(False)
 
     End Sub

@@ -456,6 +456,7 @@ Partial Class frm_ShareFolioSetting
         Me.gpnl_AuthorisedCapital.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
+        Me.msgResult = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
 
     End Sub

@@ -177,7 +177,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' result, so it must run before them to give real values. There is no Try here: if GetDataList
     ''' throws, the field keeps the empty DataSet and the business object stays assigned.
     ''' </summary>
-    Private Sub __generateAuthCapital() Handles btnSave.Click
+    Private Sub __generateAuthCapital() Handles _btnSave.Click
         Me.sdrCapitalFormat = BrasatiaException.BrasatiaException.getNewObject
         If Not Me._dsAuthCapital Is Nothing Then
             Me._dsAuthCapital = Nothing
@@ -651,7 +651,7 @@ Partial Public Class frm_SharePaymentDetail
             Me.chkChequePayment.Checked = clsConst.falseValue
 
             ' Puts the save button's caption back to the gc_sc298 text.
-            Me.btnSave.Text = ClientStringScript.gc_sc298
+            Me._btnSave.Text = ClientStringScript.gc_sc298
         Catch ex As Exception
         End Try
     End Sub

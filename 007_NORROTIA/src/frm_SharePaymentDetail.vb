@@ -13,15 +13,15 @@ Partial Public Class frm_SharePaymentDetail
     ''' </summary>
     Friend WithEvents GradientPanel2 As UIComponents.GradientPanel
     Friend WithEvents btn_New As System.Windows.Forms.Button
-    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents grd_SPaymentDetail As GenericDataGridView.GenericDataGridView
-    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents txt_BoardMeetingNo As WebControl.WebTextBox
-    Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend Label18 As System.Windows.Forms.Label
+    Friend Label17 As System.Windows.Forms.Label
+    Friend Label2 As System.Windows.Forms.Label
     Friend WithEvents cmb_CategoryOfShare As WebControl.WebCombo
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend Label3 As System.Windows.Forms.Label
     Friend WithEvents btn_Close As System.Windows.Forms.Button
     Friend WithEvents btn_save As System.Windows.Forms.Button
     ''' <summary>
@@ -31,14 +31,14 @@ Partial Public Class frm_SharePaymentDetail
     ''' </summary>
     Friend WithEvents dtp_DateOf1stCall As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpDateofBoardMeeting As System.Windows.Forms.DateTimePicker
-    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend Label7 As System.Windows.Forms.Label
     Friend WithEvents chk_3rdCall_Amt As System.Windows.Forms.CheckBox
     Friend WithEvents chk_2ndCall_Amt As System.Windows.Forms.CheckBox
     Friend WithEvents chk_1stCall_Amt As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend Label1 As System.Windows.Forms.Label
+    Friend Label5 As System.Windows.Forms.Label
+    Friend Label4 As System.Windows.Forms.Label
     Friend WithEvents dtp_DateOf3rdCall As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtp_DateOf2ndCall As System.Windows.Forms.DateTimePicker
     Friend WithEvents chk_AmtDueIsEqualToAmtPaid As System.Windows.Forms.CheckBox
@@ -49,20 +49,20 @@ Partial Public Class frm_SharePaymentDetail
     ''' </summary>
     Friend WithEvents rdb_IsPaidUp_No As System.Windows.Forms.RadioButton
     Friend WithEvents rdb_IsPaidUp_Yes As System.Windows.Forms.RadioButton
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend Label6 As System.Windows.Forms.Label
+    Friend Label8 As System.Windows.Forms.Label
+    Friend Label9 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents lbl_PaymentType As System.Windows.Forms.Label
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents lbl_PayDetails As System.Windows.Forms.Label
-    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend Label11 As System.Windows.Forms.Label
     Friend WithEvents txt_NominalValue As WebControl.WebTextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents GpBox_PerShare As System.Windows.Forms.GroupBox
     Friend WithEvents txt_PremiumVal As WebControl.WebTextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend Label14 As System.Windows.Forms.Label
     Friend WithEvents lbl_PayDetails_Atpar As System.Windows.Forms.Label
     ''' <summary>
     ''' These column fields are typed as grid columns. What they display and their order come from

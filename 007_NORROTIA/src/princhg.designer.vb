@@ -305,6 +305,11 @@ Partial Class princhg
         Me.Text = "princhg"
         Me.GroupBox20.ResumeLayout(False)
         Me.GroupBox20.PerformLayout()
+        Me.DTP1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP1)
+        Me.DTP2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP2)
+        Me.fileSign = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

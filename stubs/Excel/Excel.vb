@@ -22,9 +22,12 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Enum XlFileFormat
         xlWorkbookNormal = -4143
+        xlXMLSpreadsheet = 46
+        xlExcel8 = 56
     End Enum
 
     Public Enum XlSaveAsAccessMode
+        xlNoChange = 1
         xlExclusive = 3
     End Enum
 

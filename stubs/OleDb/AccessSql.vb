@@ -156,6 +156,7 @@ Namespace Global.System.Data.OleDb
                 i += 1
             End While
 
+            UnqualifySetColumns(out)
             Dim result As String = String.Concat(out.Select(Function(x) x.T))
             Return Ddl(result)
         End Function
@@ -223,7 +224,7 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Jet takes a name that is no column as a parameter. The entity INSERTs are written as
-        ''' "INSERT INTO t (,a,b ) VALUES( a b )" and the UPDATEs as "SET a=a,b=b WHERE id=?",
+        ''' "INSERT INTO t (,a,b ) VALUES( a b )" and the UPDATEs as "SET ,a=a,b=b WHERE id=?",
         ''' with one command parameter per name: when the command holds that many more parameters
         ''' than the text has placeholders, those names become placeholders.
         ''' </summary>
@@ -287,7 +288,39 @@ Namespace Global.System.Data.OleDb
                 For Each r As Integer In pairs
                     toks(r) = New Token(Kind.Param, "?")
                 Next
+                ' "SET  ,a=a": drop the comma before the first entry
+                Dim setAt As Integer = toks.FindIndex(Function(t) t.K = Kind.Word AndAlso t.T.ToUpperInvariant() = "SET")
+                Dim afterSet As Integer = If(setAt >= 0, NextSolid(toks, setAt + 1), -1)
+                If afterSet >= 0 AndAlso toks(afterSet).T = "," Then toks(afterSet) = New Token(Kind.Space, " ")
             End If
+        End Sub
+
+        ''' <summary>
+        ''' "UPDATE t SET t.a = 1": SQLite takes no table name before the columns of the SET list.
+        ''' </summary>
+        Private Shared Sub UnqualifySetColumns(ByVal toks As List(Of Token))
+            Dim first As Integer = NextSolid(toks, 0)
+            If first < 0 OrElse toks(first).T.ToUpperInvariant() <> "UPDATE" Then Return
+            Dim setAt As Integer = toks.FindIndex(Function(t) t.K = Kind.Word AndAlso t.T.ToUpperInvariant() = "SET")
+            If setAt < 0 Then Return
+            Dim depth As Integer = 0
+            Dim j As Integer = setAt + 1
+            While j < toks.Count
+                Dim t As Token = toks(j)
+                If t.T = "(" Then depth += 1
+                If t.T = ")" Then depth -= 1
+                If depth = 0 AndAlso t.K = Kind.Word AndAlso t.T.ToUpperInvariant() = "WHERE" Then Exit While
+                If depth = 0 AndAlso (t.K = Kind.Word OrElse t.K = Kind.Bracket) AndAlso j + 2 < toks.Count AndAlso toks(j + 1).T = "." Then
+                    Dim prev As Integer = PrevSolid(toks, j - 1)
+                    Dim eq As Integer = NextSolid(toks, j + 3)
+                    If (prev = setAt OrElse toks(prev).T = ",") AndAlso eq >= 0 AndAlso toks(eq).T = "=" Then
+                        toks.RemoveAt(j)
+                        toks.RemoveAt(j)
+                        Continue While
+                    End If
+                End If
+                j += 1
+            End While
         End Sub
 
         Private Shared Function PrevWord(ByVal out As List(Of Token)) As String

@@ -62,6 +62,7 @@ CREATE TABLE [Address] (
   [FlagN3] DOUBLE,
   [FlagN4] DOUBLE,
   [FlagN5] DOUBLE,
+  [CompanyId] INT,
   [DirectorID] INT,
   [DirectorMasterId] INT,
   [LinkedTable] TEXT COLLATE NOCASE,
@@ -265,7 +266,7 @@ CREATE TABLE [AuditorComment] (
 );
 
 CREATE TABLE [AuditorMaster] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [display_name] TEXT COLLATE NOCASE
 );
 
@@ -281,7 +282,8 @@ CREATE TABLE [AudTenureDetaisADT1] (
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagC4] TEXT COLLATE NOCASE
+  [FlagC4] TEXT COLLATE NOCASE,
+  [ID0AudTenureDetaisADT1] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [AuthCapitalMaster] (
@@ -317,17 +319,30 @@ CREATE TABLE [Autofill] (
 
 CREATE TABLE [Board_Board] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [IsActive] TEXT COLLATE NOCASE
+  [IsActive] TEXT COLLATE NOCASE,
+  [MasterId] INT
 );
 
 CREATE TABLE [Board_Master] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [IsActive] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [BOARD_MEETING_WORD] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [CompanyCode] TEXT COLLATE NOCASE
+);
+
+CREATE TABLE [BoardMaster] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [AGM_Date] DATETIME,
+  [ActiveOnUpToDate] DATETIME,
+  [IsActive] TEXT COLLATE NOCASE,
+  [IsNewEntry] TEXT COLLATE NOCASE,
+  [SubBoardId] INT,
+  [fyear] INT,
+  [fyear0] TEXT COLLATE NOCASE,
+  [srno] INT
 );
 
 CREATE TABLE [BoardMeetingFolio] (
@@ -353,7 +368,10 @@ CREATE TABLE [CapitalStructure] (
 );
 
 CREATE TABLE [Cert] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Cert_DataId] INT,
+  [data] TEXT COLLATE NOCASE,
+  [info_Cert] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Cert_time] (
@@ -377,6 +395,7 @@ CREATE TABLE [CertData] (
   [FlagC5] TEXT COLLATE NOCASE,
   [Cert_Id] INT,
   [Comp_Id] INT,
+  [CompanyMaster] TEXT COLLATE NOCASE,
   [DIN] TEXT COLLATE NOCASE,
   [DName] TEXT COLLATE NOCASE,
   [Dir_Name] TEXT COLLATE NOCASE
@@ -436,6 +455,12 @@ CREATE TABLE [CHG_7] (
   [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE
 );
 
+CREATE TABLE [City] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CityId] INT,
+  [CityName] TEXT COLLATE NOCASE
+);
+
 CREATE TABLE [ClassCategories] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [CATEGORY_CODE] TEXT COLLATE NOCASE
@@ -492,6 +517,7 @@ CREATE TABLE [Code_Tbl] (
 
 CREATE TABLE [ComapnyDataTable] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [COMP_CODE] TEXT COLLATE NOCASE,
   [DB_FILENAME] TEXT COLLATE NOCASE
 );
 
@@ -535,25 +561,6 @@ CREATE TABLE [CountryMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
-CREATE TABLE [DataBase/Envir.certif] (
-  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FormName] TEXT COLLATE NOCASE,
-  [DisplayName] TEXT COLLATE NOCASE,
-  [AccountType] TEXT COLLATE NOCASE,
-  [Whthr_Ass_Fw] TEXT COLLATE NOCASE,
-  [Membrshp_Num] TEXT COLLATE NOCASE,
-  [FlagN1] TEXT COLLATE NOCASE,
-  [FlagN2] TEXT COLLATE NOCASE,
-  [FlagN3] TEXT COLLATE NOCASE,
-  [FlagC1] TEXT COLLATE NOCASE,
-  [FlagC2] TEXT COLLATE NOCASE,
-  [FlagC3] TEXT COLLATE NOCASE
-);
-
-CREATE TABLE [dbprodGrpdetl] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [DepositAmount_Form_DPT3] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [MasterId] TEXT COLLATE NOCASE,
@@ -568,6 +575,7 @@ CREATE TABLE [DepositAmount_Form_DPT3] (
 
 CREATE TABLE [DesignationMas] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [D] TEXT COLLATE NOCASE,
   [Designation] TEXT COLLATE NOCASE,
   [IsActive] TEXT COLLATE NOCASE
 );
@@ -578,7 +586,7 @@ CREATE TABLE [Designer_Mas] (
 );
 
 CREATE TABLE [DesignerMas] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Position] TEXT COLLATE NOCASE
 );
 
@@ -714,16 +722,14 @@ CREATE TABLE [DocumentSummaryfyear] (
 );
 
 CREATE TABLE [Employee] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Empid] INT,
   [active] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [EmployeeReg] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
-CREATE TABLE [EntityName] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyId] INT
 );
 
 CREATE TABLE [EquityShareBreakup] (
@@ -797,7 +803,8 @@ CREATE TABLE [Financial_Parameters] (
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [Fyear] INT,
-  [Delflag] INT
+  [Delflag] INT,
+  [SupplementType] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [FinancialTag] (
@@ -905,7 +912,8 @@ CREATE TABLE [Form1_DtlsOfArticles] (
   [FlagN3] TEXT COLLATE NOCASE,
   [FlagN4] TEXT COLLATE NOCASE,
   [FlagN5] TEXT COLLATE NOCASE,
-  [Form1_2_Id] INT
+  [Form1_2_Id] INT,
+  [MasterId] INT
 );
 
 CREATE TABLE [Form1_DtlsOfPromoters] (
@@ -995,7 +1003,8 @@ CREATE TABLE [Form1_DtlsOfPromoters] (
   [FlagN3] TEXT COLLATE NOCASE,
   [FlagN4] TEXT COLLATE NOCASE,
   [FlagN5] TEXT COLLATE NOCASE,
-  [Form1_2_Id] INT
+  [Form1_2_Id] INT,
+  [MasterId] INT
 );
 
 CREATE TABLE [Form1_tbl2] (
@@ -1094,7 +1103,8 @@ CREATE TABLE [Form23_Liquidator] (
   [FlagN1] DOUBLE,
   [FlagN2] DOUBLE,
   [FlagN3] DOUBLE,
-  [DELETED] TEXT COLLATE NOCASE
+  [DELETED] TEXT COLLATE NOCASE,
+  [Data_Form23_ID] INT
 );
 
 CREATE TABLE [Form2_Cash] (
@@ -1455,10 +1465,6 @@ CREATE TABLE [FormADT_1] (
   [FlagN3] CURRENCY
 );
 
-CREATE TABLE [FormADT_10FormADT_1] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [FormatSetting] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [dateformat] TEXT COLLATE NOCASE,
@@ -1472,10 +1478,6 @@ CREATE TABLE [FormatSetting] (
 );
 
 CREATE TABLE [FormOfShares] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
-CREATE TABLE [FormQ30FormQ3] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
@@ -1622,7 +1624,8 @@ CREATE TABLE [LoginPWSetting] (
 
 CREATE TABLE [M20AC_LEDGER] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FLG_N1] TEXT COLLATE NOCASE
+  [FLG_N1] TEXT COLLATE NOCASE,
+  [fyear] INT
 );
 
 CREATE TABLE [Master_Form_DPT3] (
@@ -2059,6 +2062,7 @@ CREATE TABLE [NodeTagData] (
   [FlagN3] DOUBLE,
   [DelFlag] DOUBLE,
   [ParentTagID] INT,
+  [Position] TEXT COLLATE NOCASE,
   [TempNodeID] INT
 );
 
@@ -2078,34 +2082,6 @@ CREATE TABLE [notes_tags] (
   [Flag_N3] INT,
   [FYear] INT,
   [FrmType] TEXT COLLATE NOCASE
-);
-
-CREATE TABLE [Nothing] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [<li field='Id'><input type='Hidden' id='_li_Id' /> </li>] INT,
-  [<li field='S_No'><label id='_lbl_S_No'>Sr.No</label> <input type='text' id='_txt_S_No' /></li>] INT,
-  [<li field='Folio_No'><label id='_lbl_Folio_No'>Folio No/DP XX00/00000000</label><input type='text' id='_txt_Folio_No' /> </li>] TEXT COLLATE NOCASE,
-  [<li field='P_Name'> <label id='_lbl_P_Name'>Name of Proposed/Actual Allotee</label><input type='text' id='_txt_P_Name' /> </li>] TEXT COLLATE NOCASE,
-  [<li field='Date_of_Issue'><label id='_lbl_Date_of_Issue'>Date of Issue of share Certificate</label><input type='text' id='_txt_Date_of_Issue' /></li>] INT,
-  [<li field='Class_Share'><label id='_lbl_Class_Share'>Class of Shares</label><input type='text' id='_txt_Class_Share' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_original_Share'><label id='_lbl_Date_original_Share'>Date of Original Issue Of share Certif</label><input type='text' id='_txt_Date_original_Share' /></li>] INT,
-  [<li field='Original_Share'><label id='_lbl_Original_Share'>Original share certificate </label><input type='text' id='_txt_Original_Share' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Total_Num_Share'><label id='_lbl_Total_Num_Share'>Total Number of Shares</label><input type='text' id='_txt_Total_Num_Share' /></li>] DOUBLE,
-  [<li field='Distinctive_From'><label id='_lbl_Distinctive_From'>Distinctive No(from)</label> <input type='text' id='_txt_Distinctive_From' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Distinctive_To'><label id='_lbl_Distinctive_To'>Distinctive No(To)</label><input type='text' id='_txt_Distinctive_To' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Duplicate'><label id='_lbl_Date_Duplicate'>Date of Duplicate Share</label><input type='text' id='_txt_Date_Duplicate' /></li>] INT,
-  [<li field='Resion_Duplicate'><label id='_lbl_Resion_Duplicate'>Reason For Duplicate Share</label><input type='text' id='_txt_Resion_Duplicate' /></li>] TEXT COLLATE NOCASE,
-  [<li field='No_Sh_Applicable'><label id='_lbl_No_Sh_Applicable'>Share Duplicate against original share </label><input type='text' id='_txt_No_Sh_Applicable' /></li>] DOUBLE,
-  [<li field='Ref_Member'><label id='_lbl_Ref_Member'>Reference to Register of Members</label><input type='text' id='_txt_Ref_Member' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Remarks'><label id='_lbl_Remarks'>Remarks(Eg.Sh lying in Demat A/C )</label><input type='text' id='_txt_Remarks' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Total_No_Sh_Dup'><label id='_lbl_Total_No_Sh_Dup'>Total No Of Shares Duplicate</label><input type='text' id='_txt_Total_No_Sh_Dup' /></li>] DOUBLE,
-  [<li field='FYear'><label id='_lbl_FYear'> F.Year</label> <input type='text' id='_txt_FYear' /></li>] INT,
-  [<li field='FlagC1'><label id='_lbl_FlagC1'>Flag C1</label> <input type='text' id='_txt_FlagC1' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC2'><label id='_lbl_FlagC2'>Flag C2</label> <input type='text' id='_txt_FlagC2' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC3'><label id='_lbl_FlagC3'>Flag C3</label> <input type='text' id='_txt_FlagC3' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagN1'><label id='_lbl_FlagN1'>Flag N1</label> <input type='text' id='_txt_FlagN1' /></li>] DOUBLE,
-  [<li field='FlagN2'><label id='_lbl_FlagN2'>Flag N2</label> <input type='text' id='_txt_FlagN2' /></li>] DOUBLE,
-  [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE
 );
 
 CREATE TABLE [OtherInvite] (
@@ -2178,7 +2154,9 @@ CREATE TABLE [ProductMaster] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagN1] INT,
   [FlagN2] INT,
-  [prodId] INT
+  [PrdGrpDetId] INT,
+  [prodId] INT,
+  [tblPrdGrpId] INT
 );
 
 CREATE TABLE [ProductQuantitativeInfo] (
@@ -2230,6 +2208,12 @@ CREATE TABLE [ReconIndirectTax] (
   [FlagN2] DOUBLE,
   [FlagN3] DOUBLE,
   [FlagN4] DOUBLE
+);
+
+CREATE TABLE [RegionTbl] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [RegionName] TEXT COLLATE NOCASE,
+  [regionid] INT
 );
 
 CREATE TABLE [Register] (
@@ -2314,6 +2298,10 @@ CREATE TABLE [ROC_Master_23] (
   [RoCCode] TEXT COLLATE NOCASE
 );
 
+CREATE TABLE [RTFTab] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+);
+
 CREATE TABLE [SBMeet] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [AuthcapialMasterId] INT,
@@ -2363,6 +2351,12 @@ CREATE TABLE [Scheme_mgt_7] (
 
 CREATE TABLE [Section_30A] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
+);
+
+CREATE TABLE [SectorTbl] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [SectorId] INT,
+  [SectorName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [SH7_MA_TableDetail] (
@@ -2463,6 +2457,7 @@ CREATE TABLE [Share_Allotment] (
 CREATE TABLE [ShareAllotment] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ShareCategoryId] INT,
+  [cnt] TEXT COLLATE NOCASE,
   [recdshareauthid] INT
 );
 
@@ -2550,6 +2545,7 @@ CREATE TABLE [ShareCapitalDetail] (
   [Delflag] INT,
   [frmtype] TEXT COLLATE NOCASE,
   [Fyearid] INT,
+  [IncrDecr] TEXT COLLATE NOCASE,
   [formtype] TEXT COLLATE NOCASE
 );
 
@@ -2597,6 +2593,7 @@ CREATE TABLE [ShareIncreaseDecrease] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [DelFlag] INT,
+  [Deptid] INT,
   [IncrDicrNo] INT,
   [UpTo] TEXT COLLATE NOCASE
 );
@@ -2630,10 +2627,6 @@ CREATE TABLE [ShareSchemeApp_Master] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
-CREATE TABLE [sTableName] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [StyleMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
@@ -2657,14 +2650,18 @@ CREATE TABLE [SubWorkType_Master] (
   [SWDescription] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [tablename] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [TagData] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [FIN_TAG_LEVEL] TEXT COLLATE NOCASE,
   [FYear] INT
+);
+
+CREATE TABLE [tbl1_tbl2] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+);
+
+CREATE TABLE [tbl1_tbl2_tbl3] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
 CREATE TABLE [Tbl_27INC] (
@@ -2852,7 +2849,10 @@ CREATE TABLE [tbl_FootNotes] (
   [PreYear_Flag] INT,
   [FlagN1] INT,
   [FlagN2] INT,
-  [TblID] INT
+  [FromYear] TEXT COLLATE NOCASE,
+  [TblID] INT,
+  [ToYear] TEXT COLLATE NOCASE,
+  [int] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [tbl_forgn_exchange] (
@@ -2886,7 +2886,10 @@ CREATE TABLE [tbl_Form17] (
 CREATE TABLE [tbl_Form17_2] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Frm17_title] TEXT COLLATE NOCASE,
-  [fyear] INT
+  [FromYear] TEXT COLLATE NOCASE,
+  [ToYear] TEXT COLLATE NOCASE,
+  [fyear] INT,
+  [int] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Tbl_Form8] (
@@ -2922,7 +2925,8 @@ CREATE TABLE [Tbl_FormGNL2_2] (
   [Delflag] INT,
   [DataInput4] TEXT COLLATE NOCASE,
   [A6] TEXT COLLATE NOCASE,
-  [A7] TEXT COLLATE NOCASE
+  [A7] TEXT COLLATE NOCASE,
+  [fyear] INT
 );
 
 CREATE TABLE [tbl_FormMBP1] (
@@ -2961,7 +2965,8 @@ CREATE TABLE [tbl_FormMbp1_2] (
   [DelFlag] DOUBLE,
   [FIa_S] TEXT COLLATE NOCASE,
   [Fie_S] TEXT COLLATE NOCASE,
-  [Flag_n2] INT
+  [Flag_n2] INT,
+  [fyear] INT
 );
 
 CREATE TABLE [tbl_FormMGT7] (
@@ -2971,7 +2976,8 @@ CREATE TABLE [tbl_FormMGT7] (
 
 CREATE TABLE [tbl_FormMGT7_Debenture] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT,
+  [fyear] INT
 );
 
 CREATE TABLE [tbl_FormMGT7_FIAdtl] (
@@ -3286,11 +3292,13 @@ CREATE TABLE [tblApplicantMaster] (
 );
 
 CREATE TABLE [tblApplicantTransaction] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Applicant] TEXT COLLATE NOCASE,
   [ApplicantMasterId] INT,
   [Applicantcode] TEXT COLLATE NOCASE,
   [Applicantname] TEXT COLLATE NOCASE,
-  [Member] TEXT COLLATE NOCASE
+  [Member] TEXT COLLATE NOCASE,
+  [code] INT
 );
 
 CREATE TABLE [tblAuditor_report] (
@@ -3489,7 +3497,8 @@ CREATE TABLE [tblForm23ResoAgreement] (
   [flagC2] TEXT COLLATE NOCASE,
   [flagN1] DOUBLE,
   [flagN2] DOUBLE,
-  [DELETED] TEXT COLLATE NOCASE
+  [DELETED] TEXT COLLATE NOCASE,
+  [Data_Form23_ID] INT
 );
 
 CREATE TABLE [tblGeneralInfo] (
@@ -3544,14 +3553,6 @@ CREATE TABLE [tblMemberDetails] (
   [CustId] INT
 );
 
-CREATE TABLE [tblOrganisation000] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Districts] TEXT COLLATE NOCASE,
-  [Firmname] TEXT COLLATE NOCASE,
-  [Talukas] TEXT COLLATE NOCASE,
-  [firmaddress] TEXT COLLATE NOCASE
-);
-
 CREATE TABLE [tblPenality] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [DirName] TEXT COLLATE NOCASE,
@@ -3570,7 +3571,7 @@ CREATE TABLE [tblPenality] (
 );
 
 CREATE TABLE [tblPGroupMaster] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [groupcode] TEXT COLLATE NOCASE,
   [GroupId] INT
 );
@@ -3628,6 +3629,7 @@ CREATE TABLE [TemplateMas] (
   [FlagN2] TEXT COLLATE NOCASE,
   [FlagN3] TEXT COLLATE NOCASE,
   [CompID] INT,
+  [CompanyMaster] TEXT COLLATE NOCASE,
   [ResolutionID] INT,
   [TempName] TEXT COLLATE NOCASE
 );
@@ -3648,7 +3650,9 @@ CREATE TABLE [TemplateNode] (
   [FlagN2] DOUBLE,
   [FlagN3] DOUBLE,
   [NodeText] TEXT COLLATE NOCASE,
-  [Parent_ID] INT
+  [Parent_ID] INT,
+  [Position] TEXT COLLATE NOCASE,
+  [TempNodeID] INT
 );
 
 CREATE TABLE [TransofShare] (
@@ -3813,7 +3817,8 @@ CREATE TABLE [W23AC_FormGNL3] (
   [FlagN2] DOUBLE,
   [Delflag] INT,
   [DataInput4] TEXT COLLATE NOCASE,
-  [ID_Tab2] TEXT COLLATE NOCASE
+  [ID_Tab2] TEXT COLLATE NOCASE,
+  [fyear] INT
 );
 
 CREATE TABLE [W23AC_FormGNL3KMP] (
@@ -3866,5 +3871,6 @@ CREATE TABLE [word_doc] (
 );
 
 CREATE TABLE [YearMaster] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [fromdate] DATETIME
 );

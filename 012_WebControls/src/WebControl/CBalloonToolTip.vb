@@ -22,6 +22,7 @@ Namespace WebControl
             Office2000 = 0
             ModernStyle = 0
             Fancy = 0
+            ttFancy = 0
             BTTS_FLAT = 0
             Balloon = 1
             BalloonStyle = 1

@@ -66,6 +66,27 @@ Namespace LiveUpdate
         End Sub
 
         <Fact>
+        Public Sub RollBackPutsTheBackedUpUpdateListBackIntoConfig()
+            Dim backupDir As String = Path.Combine(Application.StartupPath, "23ACBackup")
+            Dim madeConfig As Boolean = Not Directory.Exists(ConfigDir)
+            Directory.CreateDirectory(backupDir)
+            Directory.CreateDirectory(ConfigDir)
+            File.WriteAllText(Path.Combine(backupDir, "23Acliveupdate.xml"), UpdateList(1, 0, "1.0", "1.0"))
+            File.WriteAllText(Path.Combine(ConfigDir, "23Acliveupdate.xml"), UpdateList(1, 1, "1.1", "1.0"))
+            Try
+                Using form As New Payroll.Form1()
+                    CallPrivate(form, "RollBack")
+                End Using
+                Assert.Equal(UpdateList(1, 0, "1.0", "1.0"), File.ReadAllText(Path.Combine(ConfigDir, "23Acliveupdate.xml")))
+                Assert.False(File.Exists(Path.Combine(Application.StartupPath, "23Acliveupdate.xml")))
+            Finally
+                Directory.Delete(backupDir, True)
+                File.Delete(Path.Combine(ConfigDir, "23Acliveupdate.xml"))
+                If madeConfig Then Directory.Delete(ConfigDir)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub UnpackReplacesTheInstalledFileWithTheZippedOne()
             Dim dir As String = Path.Combine(Path.GetTempPath(), "lu-" & Guid.NewGuid().ToString("N"))
             Directory.CreateDirectory(dir)
