@@ -51,7 +51,7 @@ Public Class BaseDALC
                         If obj.Parents IsNot Nothing Then
                             cmd = New OleDb.OleDbCommand
                             If DatabaseSetup.GetInsertQuery(obj.Parents, cmd) Then
-                                Dim res As String = W23ACEntity.EntityBaseNew.DBNullConvert(con.ExecuteNonQuery(cmd), "").ToString
+                                Dim res As String = W23ACEntity.EntityBaseNew.DBNullConvert(con.ExecuteNonQuery(cmd), "Company").ToString
                                 Dim id As Long
                                 If obj.Parents.GetId > 0 Then
                                     id = obj.Parents.GetId
@@ -65,7 +65,7 @@ Public Class BaseDALC
                                         [cobj].SetMasterId(id)
                                         cmd = New OleDb.OleDbCommand
                                         If DatabaseSetup.GetInsertQuery([cobj], cmd) Then
-                                            If W23ACEntity.EntityBaseNew.DBNullConvert(con.ExecuteNonQuery(cmd), "") = 0 Then
+                                            If W23ACEntity.EntityBaseNew.DBNullConvert(con.ExecuteNonQuery(cmd), "Company") = 0 Then
                                                 webex.Message = Brasatia.Web.Const23Ac.ERR_DATABASE
                                                 Exit For
                                             End If
@@ -94,6 +94,7 @@ Public Class BaseDALC
         Finally
             If webex.Message = Brasatia.Web.Const23Ac.SUCCESS_SAVE Then
                 Dim temp As Boolean = con.Commit()
+                ret = True
             Else
                 webex.InsertedId = 0
                 Dim temp As Boolean = con.RollBack()

@@ -39,8 +39,8 @@ Partial Public Class DatabaseSetup
 
     ''' <summary>
     ''' Walks the entity's fields in order and builds an INSERT whose column list and values list
-    ''' grow together, adding one parameter per field written into the text; returns True on
-    ''' failure, with details left on the shared error object.
+    ''' grow together, adding one "?" parameter per field written into the text; returns True
+    ''' when the command was built, False on failure with details left on the shared error object.
     ''' </summary>
     Public Shared Function GetInsertQuery(ByVal objEntity As Entity_BaseClass, ByRef cmd As OleDbCommand, ByVal TableName As String) As Boolean
         Dim Err As Boolean = False
@@ -55,7 +55,7 @@ Partial Public Class DatabaseSetup
         ' InitPos resets the entity's field cursor; the Do...Loop While then reads the first field
         ' before MoveNext is called, so the cursor must already be on a valid field.
         objEntity.InitPos()
-        Dim nCount As Integer = 1
+        Dim nCount As Integer = 0
         Try
             Do
                 ' A date field with no value is left out of both the text and the parameters,
@@ -68,7 +68,7 @@ Partial Public Class DatabaseSetup
                     ' id test.
                     If (objEntity.IsLastItem = True) Then
                         SqlQueryFields.Append("," & objEntity.GetObjName & " )")
-                        SqlQueryValues.Append(" " & objEntity.GetObjName & " )")
+                        SqlQueryValues.Append(",? )")
                     Else
                         ' The id column is never written by an insert, and Continue Do also skips
                         ' adding its parameter.
@@ -77,13 +77,13 @@ Partial Public Class DatabaseSetup
                         Else
                             If nCount = 0 Then
                                 '// Instead of appending Query directly append into Builder
-                                SqlQueryFields.Append(objEntity.GetObjName & ",")
-                                SqlQueryValues.Append(" " & objEntity.GetObjName & ",")
+                                SqlQueryFields.Append(objEntity.GetObjName)
+                                SqlQueryValues.Append("?")
                                 nCount += 1
                             Else
                                 '// Instead of appending Query directly append into Builder
                                 SqlQueryFields.Append("," & objEntity.GetObjName)
-                                SqlQueryValues.Append(" " & objEntity.GetObjName)
+                                SqlQueryValues.Append(",?")
                             End If
                         End If
                     End If
@@ -115,7 +115,7 @@ Partial Public Class DatabaseSetup
             objError.DatabaseError = ex.Message.ToString
             objError.Message = "Errors while executing Insert Query "
         End Try
-        Return Err
+        Return Not Err
     End Function
     ''' <summary>
     ''' Reads the largest id in the table through con.ExecuteScalar and converts it with
@@ -131,7 +131,7 @@ Partial Public Class DatabaseSetup
         Return id
     End Function
     ''' <summary>
-    ''' Builds "Update Table SET a=a,b=b ... WHERE id=?" from the entity's fields, with one
+    ''' Builds "Update Table SET a=?,b=? ... WHERE id=?" from the entity's fields, with one
     ''' positional parameter per SET entry followed by the id parameter last to match the trailing
     ''' placeholder.
     ''' </summary>
@@ -143,7 +143,7 @@ Partial Public Class DatabaseSetup
         Dim objError As BrasatiaException.BrasatiaException = BrasatiaException.BrasatiaException.getObject()
         SqlQuery.Append("Update " & TableName & " SET  ")
         objEntity.InitPos()
-        Dim nCount As Integer = 1
+        Dim nCount As Integer = 0
         Try
             Do
                 If objEntity.CurrObjOleDataType = OleDb.OleDbType.Date And objEntity.CurrObjVal Is Nothing Then
@@ -156,10 +156,10 @@ Partial Public Class DatabaseSetup
                         Continue Do
                     Else
                         If nCount = 0 Then
-                            SqlQuery.Append(objEntity.GetObjName & "=" & objEntity.GetObjName)
+                            SqlQuery.Append(objEntity.GetObjName & "=?")
                             nCount += 1
                         Else
-                            SqlQuery.Append("," & objEntity.GetObjName & "=" & objEntity.GetObjName)
+                            SqlQuery.Append("," & objEntity.GetObjName & "=?")
                         End If
                     End If
                 End If
@@ -188,12 +188,12 @@ Partial Public Class DatabaseSetup
             objError.DatabaseError = ex.Message.ToString
             objError.Message = "Errors while executing Insert Query "
         End Try
-        Return Err
+        Return Not Err
     End Function
     ''' <summary>
     ''' Chooses the statement from the entity's own state: GetId of 0 builds an INSERT, IsDeleteRow
     ''' 1 a soft-delete UPDATE, IsDeleteRow 2 a DELETE, and anything else a full UPDATE; returns
-    ''' True on failure, like the other builders.
+    ''' True when the command was built, like the other builders.
     ''' </summary>
     Public Shared Function GetInsertQuery(ByVal objEntity As EntityBaseNew, ByRef cmd As OleDbCommand) As Boolean
         Dim Err As Boolean = False
@@ -206,7 +206,7 @@ Partial Public Class DatabaseSetup
             SqlQueryFields.Append("Insert Into " & objEntity.GetTableName() & " (")
             SqlQueryValues.Append(" Values( ")
             objEntity.InitPos()
-            Dim nCount As Integer = 1
+            Dim nCount As Integer = 0
             Try
                 Do
                     ' Here any field whose value is Nothing is left out, not only dates, so the
@@ -216,20 +216,20 @@ Partial Public Class DatabaseSetup
                     Else
                         If (objEntity.IsLastItem = True) Then
                             SqlQueryFields.Append("," + objEntity.GetObjName + " )")
-                            SqlQueryValues.Append(" " + objEntity.GetObjName + " )")
+                            SqlQueryValues.Append(",? )")
                         Else
                             If objEntity.GetObjName.ToString.ToLower = "id" Then
                                 Continue Do
                             Else
                                 If nCount = 0 Then
                                     '// Instead of appending Query directly append into Builder
-                                    SqlQueryFields.Append(objEntity.GetObjName + ",")
-                                    SqlQueryValues.Append(" " + objEntity.GetObjName + ",")
+                                    SqlQueryFields.Append(objEntity.GetObjName)
+                                    SqlQueryValues.Append("?")
                                     nCount += 1
                                 Else
                                     '// Instead of appending Query directly append into Builder
                                     SqlQueryFields.Append("," + objEntity.GetObjName)
-                                    SqlQueryValues.Append(" " + objEntity.GetObjName)
+                                    SqlQueryValues.Append(",?")
                                 End If
                             End If
                         End If
@@ -313,7 +313,7 @@ Partial Public Class DatabaseSetup
             Else
                 ' Full update: fields whose value is Nothing are left out entirely, so those
                 ' columns keep their stored values; for example, with Name set and Notes Nothing,
-                ' only "Name=Name" is written.
+                ' only "Name=?" is written.
                 Dim num As Int64 = 0
                 SqlQueryFields.Append("Update " & objEntity.GetTableName() & " SET  ")
                 Dim ibDo As Boolean = objEntity.InitPos()
@@ -328,10 +328,10 @@ Partial Public Class DatabaseSetup
                                 Continue Do
                             Else
                                 If i = 0 Then
-                                    SqlQueryFields.Append(objEntity.GetObjName + "=" + objEntity.GetObjName)
+                                    SqlQueryFields.Append(objEntity.GetObjName + "=?")
                                     i += 1
                                 Else
-                                    SqlQueryFields.Append("," + objEntity.GetObjName + "=" + objEntity.GetObjName)
+                                    SqlQueryFields.Append("," + objEntity.GetObjName + "=?")
                                 End If
                             End If
                         End If
@@ -362,7 +362,7 @@ Partial Public Class DatabaseSetup
                 End Try
             End If
         End If
-        Return Err
+        Return Not Err
     End Function
 
     ''' <summary>

@@ -2,7 +2,7 @@
 ''' Base for the Word entities. It keeps a column count (TotalItem) and a zero-based cursor
 ''' (Position). Subclasses override CurrObjVal, GetObjName and the type functions keyed on Position,
 ''' and GetTableName, GetId and IsDeleteRow describe the row as a whole. The walk goes: call
-''' InitPos, read the current column, then call MoveNext until it returns True.
+''' InitPos, read the current column, then call MoveNext and go on while it returns True.
 ''' </summary>
 <Serializable()> Public Class EntityBaseNew
     Implements ICloneable
@@ -87,15 +87,15 @@
     End Function
 
     ''' <summary>
-    ''' Advances the cursor first, then returns True once it has passed the last column. The True
-    ''' result therefore means "finished", which is the opposite of IEnumerator.MoveNext. For
-    ''' example, with TotalItem 19, the call made on position 18 moves to 19 and returns True, so
-    ''' column 18 must be read before that call.
+    ''' Advances the cursor first, then returns True while it stands on a column, like
+    ''' IEnumerator.MoveNext, so the DALC walks with Do ... Loop While MoveNext. For example, with
+    ''' TotalItem 19, the call made on position 18 moves to 19 and returns False, so column 18 is
+    ''' read before that call.
     ''' </summary>
     Public Function MoveNext() As Boolean
         MoveNext = False
         Me.Position += 1
-        If Me.Position >= Me.TotalItem Then
+        If Me.Position < Me.TotalItem Then
             MoveNext = True
         End If
     End Function

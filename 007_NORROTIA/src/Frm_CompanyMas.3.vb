@@ -24,7 +24,7 @@ Partial Public Class Frm_CompanyMas
     ''' Insert call; Save_Data creates a fresh instance on each save, so nothing carries over
     ''' between attempts.
     ''' </summary>
-    Private arObjCompanyMaster As CompanyMaster
+    Private arObjCompanyMaster As W23ACBLL.CompanyMaster
     Private Wex As BrasatiaException.BrasatiaException
     Private intBranchId As Integer
     Private bMoreRecord As Boolean

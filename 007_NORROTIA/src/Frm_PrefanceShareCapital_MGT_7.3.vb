@@ -108,8 +108,8 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
     Friend WithEvents __nffd2b38b328fe2e10d03587f As TextBox
     Friend WithEvents __ne52a17ac92fe77c8d553d5a4 As TextBox
     Friend WithEvents __n742ef2bb209e9ea73760a276 As TextBox
-    Friend WithEvents __nf0f639189843668f480629df As TextBox
-    Friend WithEvents __n0c5490ca2f6d61c2d410e790 As TextBox
+    Friend WithEvents __nf0f639189843668f480629df As RadioButton
+    Friend WithEvents __n0c5490ca2f6d61c2d410e790 As RadioButton
     Friend WithEvents __n05565904fe65aa6c49626e54 As TextBox
     Friend WithEvents __n2aebe12132ddb192f4a5160f As TextBox
     Friend WithEvents __naa885d1d2fc9879a4af1d726 As TextBox
@@ -217,5 +217,71 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
         ffl(__na7f9045547466ec8dd4ae6db.Tag.ToString + __n330f727f4b59150983aa6292.Tag.ToString(), __n2aebe12132ddb192f4a5160f)
         ffl(__nc3cc23dd4a7202e19f344b6a.Tag.ToString + __n6d2bae4fd9f6892ec95bdbc8.Tag.ToString(), __naa885d1d2fc9879a4af1d726)
         ffl(__nc3cc23dd4a7202e19f344b6a.Tag.ToString + __n330f727f4b59150983aa6292.Tag.ToString(), __n14c85afd45ee6028313acea4)
+    End Sub
+
+    ''' <summary>
+    ''' Amount = number of shares times nominal value, for each 1A row of the grid above, as
+    ''' Txt_1A_CT_NumberOfShares_TextChanged does for the named boxes.
+    ''' </summary>
+    Private Sub Grid1A_CT_TextChanged(sender As Object, e As EventArgs) Handles __n88a570240d07fd1ed883b7b9.TextChanged, __n067dba1d4cb3765f24fcd163.TextChanged
+        __n434437dd2e551013d4d24b6c.Text = CStr(Val(__n88a570240d07fd1ed883b7b9.Text) * Val(__n067dba1d4cb3765f24fcd163.Text))
+    End Sub
+
+    Private Sub Grid1A_IC_TextChanged(sender As Object, e As EventArgs) Handles __nf5ced90fd1be73a76a863237.TextChanged, __n3ff9292ba5f21031dff50cc2.TextChanged
+        __n14016934aaeb3931346dc771.Text = CStr(Val(__nf5ced90fd1be73a76a863237.Text) * Val(__n3ff9292ba5f21031dff50cc2.Text))
+    End Sub
+
+    Private Sub Grid1A_SC_TextChanged(sender As Object, e As EventArgs) Handles __n907fc8ee5625eb4ce539e155.TextChanged, __nf25a3ecbac0116fdbb747757.TextChanged
+        __n0cbe2530826620a35c083d1e.Text = CStr(Val(__n907fc8ee5625eb4ce539e155.Text) * Val(__nf25a3ecbac0116fdbb747757.Text))
+    End Sub
+
+    Private Sub Grid1A_PC_TextChanged(sender As Object, e As EventArgs) Handles __nf038decc242e73ab95e6a7bc.TextChanged, __n2d37035d29adb13da1bc43a5.TextChanged
+        __nae592fea7a46588094901044.Text = CStr(Val(__nf038decc242e73ab95e6a7bc.Text) * Val(__n2d37035d29adb13da1bc43a5.Text))
+    End Sub
+
+    Private Sub Grid1A_IS_TextChanged(sender As Object, e As EventArgs) Handles __n5ef358b2b0d9ec7733f53e68.TextChanged, __nbd3dd7a61e34584edd374ac1.TextChanged
+        __nc8375c97ff4de7ffd388c9d4.Text = CStr(Val(__n5ef358b2b0d9ec7733f53e68.Text) * Val(__nbd3dd7a61e34584edd374ac1.Text))
+    End Sub
+
+    ''' <summary>
+    ''' Breakup share counts: increase and decrease totals from their reasons, and the year-end count
+    ''' from the opening count, as Txt_INC1_NumberOfShares_TextChanged does for the named boxes.
+    ''' </summary>
+    Private Sub GridBreakup_NumberOfShares_TextChanged(sender As Object, e As EventArgs) Handles __na352b1a99ea9f8e7a2db9014.TextChanged, __n5c6037e17112ad2502ced33a.TextChanged, __ne8546cc76760ca144478fd5a.TextChanged, __nf94d7226f46fe9ddfec9f135.TextChanged, __nbd4fc42a21f1f860a1030e6e.TextChanged, __n8f11b05da785e43e713d0377.TextChanged, __nf299791cddd3d6664f667084.TextChanged, __n9d1e0e2d9459d06523ad13e2.TextChanged
+        __ndf5a59a3fc11519aaa5e9566.Text = CStr(Val(__n5c6037e17112ad2502ced33a.Text) + Val(__ne8546cc76760ca144478fd5a.Text) + Val(__nf94d7226f46fe9ddfec9f135.Text))
+        __na12871fee210fb8619291eae.Text = CStr(Val(__nbd4fc42a21f1f860a1030e6e.Text) + Val(__n8f11b05da785e43e713d0377.Text) + Val(__nf299791cddd3d6664f667084.Text) + Val(__n9d1e0e2d9459d06523ad13e2.Text))
+        __nffd2b38b328fe2e10d03587f.Text = CStr(Val(__na352b1a99ea9f8e7a2db9014.Text) + Val(__n5c6037e17112ad2502ced33a.Text) + Val(__ne8546cc76760ca144478fd5a.Text) + Val(__nf94d7226f46fe9ddfec9f135.Text) - (Val(__nbd4fc42a21f1f860a1030e6e.Text) + Val(__n8f11b05da785e43e713d0377.Text) + Val(__nf299791cddd3d6664f667084.Text) + Val(__n9d1e0e2d9459d06523ad13e2.Text)))
+    End Sub
+
+    ''' <summary>
+    ''' Breakup nominal amounts, paid-up amounts and premiums: each column's increase and decrease
+    ''' totals from its reasons. The year-end amounts stand as entered.
+    ''' </summary>
+    Private Sub GridBreakup_TotalNominalAmount_TextChanged(sender As Object, e As EventArgs) Handles __na8b1b4fe0930de4baff9b552.TextChanged, __nd2b626dae0c97499d0cc2bdc.TextChanged, __n7a53cc5deb60512f3dacacc7.TextChanged, __n9652595f37edd08c51dfa265.TextChanged, __n68aa2e2ee5dff96e3355e6c7.TextChanged, __n83891d7fe85c33e52c8b4e58.TextChanged, __ndc0e9c3658a1a3ed1ec94274.TextChanged
+        __ndffc5883aeb580c84ea339b2.Text = CStr(Val(__na8b1b4fe0930de4baff9b552.Text) + Val(__nd2b626dae0c97499d0cc2bdc.Text) + Val(__n7a53cc5deb60512f3dacacc7.Text))
+        __nd4ea3fc5537ce615543ea44f.Text = CStr(Val(__n9652595f37edd08c51dfa265.Text) + Val(__n68aa2e2ee5dff96e3355e6c7.Text) + Val(__n83891d7fe85c33e52c8b4e58.Text) + Val(__ndc0e9c3658a1a3ed1ec94274.Text))
+    End Sub
+
+    Private Sub GridBreakup_TotalPaidupAmount_TextChanged(sender As Object, e As EventArgs) Handles __n75046585de3d1d05fdf793a3.TextChanged, __n76041893ded822cad95e7825.TextChanged, __nf9535535516e208e35e9c0e7.TextChanged, __nffe679bb831c95b67dc17819.TextChanged, __n58f7b0780592032e4d8602a3.TextChanged, __n2f0fd1e89b8de1d57292742e.TextChanged, __nc555eab45d08845ae9f10d45.TextChanged
+        __n8d7f7d4d96368539325e532f.Text = CStr(Val(__n75046585de3d1d05fdf793a3.Text) + Val(__n76041893ded822cad95e7825.Text) + Val(__nf9535535516e208e35e9c0e7.Text))
+        __nb7586d310e5efb1b7d10a917.Text = CStr(Val(__nffe679bb831c95b67dc17819.Text) + Val(__n58f7b0780592032e4d8602a3.Text) + Val(__n2f0fd1e89b8de1d57292742e.Text) + Val(__nc555eab45d08845ae9f10d45.Text))
+    End Sub
+
+    Private Sub GridBreakup_TotalPremium_TextChanged(sender As Object, e As EventArgs) Handles __necabcf9456f655b8133caeb0.TextChanged, __n988af319139bfea146ca2abd.TextChanged, __n70e34c863b2cd26829ca7eaf.TextChanged, __n1f18d650d205d71d934c3646.TextChanged, __n452ba1ddef80246c48be7690.TextChanged, __nab897fbdedfa502b2d839b6a.TextChanged, __n4d7b3ef7300acf70c892d832.TextChanged
+        __n4e354948009000152409650b.Text = CStr(Val(__necabcf9456f655b8133caeb0.Text) + Val(__n988af319139bfea146ca2abd.Text) + Val(__n70e34c863b2cd26829ca7eaf.Text))
+        __n50cff72c8e550546d661ec23.Text = CStr(Val(__n1f18d650d205d71d934c3646.Text) + Val(__n452ba1ddef80246c48be7690.Text) + Val(__nab897fbdedfa502b2d839b6a.Text) + Val(__n4d7b3ef7300acf70c892d832.Text))
+    End Sub
+
+    ''' <summary>
+    ''' With the officer's No chosen the before/after split boxes hold 0, as Handle_SAVE_MGT7 leaves
+    ''' them when saving.
+    ''' </summary>
+    Private Sub GridTND_Officer_CheckedChanged(sender As Object, e As EventArgs) Handles __nf0f639189843668f480629df.CheckedChanged
+        If __nf0f639189843668f480629df.Checked = False Then
+            __n05565904fe65aa6c49626e54.Text = "0"
+            __n2aebe12132ddb192f4a5160f.Text = "0"
+            __naa885d1d2fc9879a4af1d726.Text = "0"
+            __n14c85afd45ee6028313acea4.Text = "0"
+        End If
     End Sub
 End Class

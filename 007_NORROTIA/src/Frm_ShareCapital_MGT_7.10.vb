@@ -111,10 +111,10 @@ __n9429193a40303966886d9f1d.Text = Val(__n2d8a2f07b3508ed650e91220.Text) + Val(_
 __n6cd1a1a840a03e7e590161f9.Text = Val(__n1d862ab0c2c6246bdfa5a7e5.Text) + Val(__n2d8a2f07b3508ed650e91220.Text) + Val(__n14c85afd45ee6028313acea4.Text) + Val(__n6d2bae4fd9f6892ec95bdbc8.Text) + Val(__n5ea6d85d0fbe5fe428c0ac09.Text) + Val(__nb4cc09a903fa62a167ff8ad0.Text) + Val(__nb0dc5c381a7c21a3fa9fdc2b.Text) + Val(__nae592fea7a46588094901044.Text) + Val(__n3d73c0c831c942c1996ca667.Text) + Val(__nbd3dd7a61e34584edd374ac1.Text) + Val(__n2d88972e9536ba54deed37db.Text) - Val(Val(__n4a095b18e3bbcbddb68389e0.Text) + Val(__nbd6e29718aa3b7dd0d1df56c.Text) + Val(__n57a811f1ed181bb2fd2786c1.Text) + Val(__nd26b715881de3752c4e857a1.Text))
 End Sub
 ''' <summary>
-''' Same recalculation for the eighth increase box. The ninth and tenth increase boxes are still
-''' added into both figures here, even though this method fires only on the eighth.
+''' Same recalculation for the eighth to tenth increase boxes and the second to fourth decrease
+''' boxes; for a decrease the increase total is rewritten unchanged.
 ''' </summary>
-Private Sub Increase8_TextChanged(sender As Object, e As EventArgs) Handles __n3d73c0c831c942c1996ca667.TextChanged
+Private Sub Increase8_TextChanged(sender As Object, e As EventArgs) Handles __n3d73c0c831c942c1996ca667.TextChanged, __nbd3dd7a61e34584edd374ac1.TextChanged, __n2d88972e9536ba54deed37db.TextChanged, __nbd6e29718aa3b7dd0d1df56c.TextChanged, __n57a811f1ed181bb2fd2786c1.TextChanged, __nd26b715881de3752c4e857a1.TextChanged
 __n9429193a40303966886d9f1d.Text = Val(__n2d8a2f07b3508ed650e91220.Text) + Val(__n14c85afd45ee6028313acea4.Text) + Val(__n6d2bae4fd9f6892ec95bdbc8.Text) + Val(__n5ea6d85d0fbe5fe428c0ac09.Text) + Val(__nb4cc09a903fa62a167ff8ad0.Text) + Val(__nb0dc5c381a7c21a3fa9fdc2b.Text) + Val(__nae592fea7a46588094901044.Text) + Val(__n3d73c0c831c942c1996ca667.Text) + Val(__nbd3dd7a61e34584edd374ac1.Text) + Val(__n2d88972e9536ba54deed37db.Text)
 ' Each call writes the closing box with the same formula, so with unchanged inputs every handler
 ' yields the same figure, whichever increase box fired it.

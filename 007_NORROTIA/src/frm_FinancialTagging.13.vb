@@ -26,7 +26,7 @@ Partial Public Class frm_FinancialTagging
     ''' cleared and precision, year and scale fields, the integer initial value, or the total row
     ''' are refreshed, depending on the tag type and the current schema format.
     ''' </summary>
-    Friend WithEvents FG As TreeGridView
+    Friend WithEvents FG As AdvancedDataGridView.TreeGridView
 
 #Region "DataGridView Load"
     Private Sub FG_CellEndEdit(ByVal e As Object, ByVal i As DataGridViewCellEventArgs) Handles FG.CellEndEdit, btn_Calculate.Click

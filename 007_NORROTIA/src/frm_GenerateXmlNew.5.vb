@@ -31,7 +31,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' calls AddGeneralInfo on it. It is created fresh at the start of SaveGeneralInfo and set to
     ''' Nothing at the end, so the helpers need it to be non-Nothing when they run.
     ''' </summary>
-    Dim objGeneralInfoBLL As GeneralInfo_BLL
+    Dim objGeneralInfoBLL As W23ACBLL.GeneralInfo_BLL
     Dim objException As BrasatiaException.BrasatiaException
     ''' <summary>
     ''' Fiscal year stamped as Fyear on every item that any helper adds.

@@ -482,7 +482,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' </summary>
     Dim XMLStr As W23ACBLL.XmlStructureMas_BLL
 
-    Dim _ComapnyMaster As CompanyMaster
+    Dim _ComapnyMaster As W23ACBLL.CompanyMaster
     Dim dtTEXTTYPE As DataSet
     Dim dsgrid_signprofile As DataSet
 

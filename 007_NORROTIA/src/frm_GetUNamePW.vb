@@ -13,7 +13,7 @@ Imports W23ACEntity.CLoginDetail
 Public Class frm_GetUNamePW
     Public IsLogsuceeess As Boolean
     Dim DataCompLoginDS As DataSet
-    Dim CompanyMasterBll As CompanyMaster
+    Dim CompanyMasterBll As W23ACBLL.CompanyMaster
     Dim Region_Path As Drawing2D.GraphicsPath
     Dim frmRef As Form
     Dim int_Status As Integer

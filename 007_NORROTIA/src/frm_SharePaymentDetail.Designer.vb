@@ -1080,7 +1080,7 @@ Partial Class frm_SharePaymentDetail
 
     Friend WithEvents _GradientPanel1 As UIComponents.GradientPanel
     Friend WithEvents _btnInsertCMPNY As System.Windows.Forms.Button
-    Friend _GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents _GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents _ChoiceSplit As System.Windows.Forms.CheckBox
     Friend WithEvents _ChoiceNoSplit As System.Windows.Forms.CheckBox
     Friend WithEvents _grdShareAllocation As GenericDataGridView.GenericDataGridView
@@ -1096,30 +1096,30 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents _GCTGCT_X002E_LabelCol As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _CNTXT_X002E_EndDate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _DelFlag As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend _GroupBox1 As System.Windows.Forms.GroupBox
-    Friend _Label4 As System.Windows.Forms.Label
+    Friend WithEvents _GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents _Label4 As System.Windows.Forms.Label
     Friend WithEvents _lblShareholderIdentity As System.Windows.Forms.Label
     Friend WithEvents _GroupBox16 As System.Windows.Forms.GroupBox
-    Friend _Label7 As System.Windows.Forms.Label
+    Friend WithEvents _Label7 As System.Windows.Forms.Label
     Friend WithEvents _txtUnitPrice_X002E_Value As WebControl.WebTextBox
     Friend WithEvents _txtNoOfShares_X002E_Value As WebControl.WebTextBox
-    Friend _Label6 As System.Windows.Forms.Label
-    Friend _Label9 As System.Windows.Forms.Label
-    Friend _Label5 As System.Windows.Forms.Label
+    Friend WithEvents _Label6 As System.Windows.Forms.Label
+    Friend WithEvents _Label9 As System.Windows.Forms.Label
+    Friend WithEvents _Label5 As System.Windows.Forms.Label
     Friend WithEvents _GroupBox11 As System.Windows.Forms.GroupBox
     Friend WithEvents _ChoiceSharesAllotted As System.Windows.Forms.RadioButton
     Friend WithEvents _ChoiceConsiderationPayable As System.Windows.Forms.RadioButton
-    Friend _Label2 As System.Windows.Forms.Label
-    Friend _Label1 As System.Windows.Forms.Label
+    Friend WithEvents _Label2 As System.Windows.Forms.Label
+    Friend WithEvents _Label1 As System.Windows.Forms.Label
     Friend WithEvents _GroupBox10 As System.Windows.Forms.GroupBox
-    Friend _Label11 As System.Windows.Forms.Label
-    Friend _Label8 As System.Windows.Forms.Label
-    Friend _Label14 As System.Windows.Forms.Label
+    Friend WithEvents _Label11 As System.Windows.Forms.Label
+    Friend WithEvents _Label8 As System.Windows.Forms.Label
+    Friend WithEvents _Label14 As System.Windows.Forms.Label
     Friend WithEvents _Share_X002E_AllotmentDateFrom_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _Share_X002E_AllotmentDateTo_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _Label16 As System.Windows.Forms.Label
-    Friend _Label17 As System.Windows.Forms.Label
-    Friend _Label18 As System.Windows.Forms.Label
+    Friend WithEvents _Label17 As System.Windows.Forms.Label
+    Friend WithEvents _Label18 As System.Windows.Forms.Label
     Friend WithEvents chkShare_X002E_Issue_X002E_ChoiceIssued_X002E_Value As System.Windows.Forms.CheckBox
     Friend WithEvents _Share_X002E_AllotmentDate_X002E_Value As System.Windows.Forms.DateTimePicker
     Friend WithEvents _chkShare_X002E_Public_X002E_Choice_X002E_Value As System.Windows.Forms.CheckBox
@@ -1131,9 +1131,9 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents _Label20 As System.Windows.Forms.Label
     Friend WithEvents _Label21 As System.Windows.Forms.Label
     Friend WithEvents _cboConsiderationType As WebControl.WebCombo
-    Friend _Label3 As System.Windows.Forms.Label
+    Friend WithEvents _Label3 As System.Windows.Forms.Label
     Friend WithEvents _btnClose As System.Windows.Forms.Button
-    Friend _btnSave As System.Windows.Forms.Button
+    Friend WithEvents _btnSave As System.Windows.Forms.Button
 
     Friend WithEvents btnCalculate As System.Windows.Forms.Button
     Friend WithEvents chkFullyPaid As System.Windows.Forms.CheckBox

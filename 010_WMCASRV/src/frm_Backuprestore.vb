@@ -121,8 +121,8 @@ Public Class frm_Backuprestore
             For Each lvi In BackupListView.CheckedItems
                 m_clientbackup = New ClientBackup()
 
-                m_clientbackup.DisplayName = lvi.SubItems.Item(0).Text
-                m_clientbackup.CompId = CInt(lvi.SubItems.Item(1).Text)
+                m_clientbackup.DisplayName = lvi.SubItems.Item(1).Text
+                m_clientbackup.CompId = CInt(lvi.SubItems.Item(0).Text)
 
                 m_clientsBackupDetails.Add(m_clientbackup)
             Next

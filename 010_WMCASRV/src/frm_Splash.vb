@@ -537,7 +537,7 @@ Public Class frm_Splash
                     Dim diar1 As IO.DirectoryInfo = IO.Directory.CreateDirectory(Application.StartupPath & "\XMLBlockDate")
                 End If
                 Try
-                    MyWeb.DownloadFile("https://licensing.example/XMLBlockDate/App1stblockdate.xml", Application.StartupPath + "\XMLBlockDate\App1stblockdate.xml")
+                    MyWeb.DownloadFile(My.Settings.BlockListUrl, Application.StartupPath + "\XMLBlockDate\App1stblockdate.xml")
                     MyWeb = Nothing
 
                 Catch ex As Exception
@@ -604,7 +604,7 @@ Public Class frm_Splash
             End If
 
             Try
-                MyWeb.DownloadFile("http://www.yahoo.com", Application.StartupPath & "\Yahoo1.htm")
+                MyWeb.DownloadFile(My.Settings.InternetCheckUrl, Application.StartupPath & "\Yahoo1.htm")
                 MyWeb = Nothing
             Catch ex As Exception
 
@@ -931,7 +931,7 @@ OfflineCheck:
             Dim strSaveAs As String
             Dim strUrl As String = ""
             strSaveAs = ""
-            strUrl = "https://updates.example/softwareweb/update.xml"
+            strUrl = My.Settings.UpdateXmlUrl
             Try
                 If Not IO.Directory.Exists(Application.StartupPath + "\softwareweb") Then
                     IO.Directory.CreateDirectory(Application.StartupPath + "\softwareweb")
@@ -1038,6 +1038,7 @@ OfflineCheck:
         Catch ex As Exception
 
         End Try
+        End
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -67,15 +67,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>
-        ''' Translates one Access command text. paramCount is the number of parameters the command
-        ''' holds; order receives, for each placeholder of the result, the index of its parameter.
+        ''' Translates one Access command text; order receives, for each placeholder of the result,
+        ''' the index of the command parameter it takes (OLE DB binds by position).
         ''' </summary>
-        Public Shared Function Translate(ByVal sql As String, ByVal paramCount As Integer, ByRef order As List(Of Integer)) As String
+        Public Shared Function Translate(ByVal sql As String, ByRef order As List(Of Integer)) As String
             Dim toks As List(Of Token) = Tokenize(sql)
-            Dim placeholders As Integer = toks.Where(Function(t) t.K = Kind.Param AndAlso t.T = "?").Count() +
-                toks.Where(Function(t) t.K = Kind.Param AndAlso t.T.StartsWith("@") AndAlso Not t.T.StartsWith("@@")).Select(Function(t) t.T.ToLowerInvariant()).Distinct().Count()
-            If paramCount > placeholders Then NamesAsParameters(toks, paramCount - placeholders)
-
             Dim out As New List(Of Token)
             Dim names As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
             order = New List(Of Integer)
@@ -102,6 +98,9 @@ Namespace Global.System.Data.OleDb
                         out.Add(New Token(Kind.Str, DateLiteral(t.T.Substring(1, t.T.Length - 2))))
                     Case Kind.Sym
                         If t.T = "&" Then
+                            out.Add(New Token(Kind.Sym, "||"))
+                        ElseIf t.T = "+" AndAlso (IsStr(toks, PrevSolid(toks, i - 1)) OrElse IsStr(toks, NextSolid(toks, i + 1))) Then
+                            ' 'a' + b joins strings in Access
                             out.Add(New Token(Kind.Sym, "||"))
                         ElseIf t.T = "*" AndAlso PrevWord(out) = "DELETE" Then
                             ' DELETE * FROM t
@@ -159,6 +158,10 @@ Namespace Global.System.Data.OleDb
             UnqualifySetColumns(out)
             Dim result As String = String.Concat(out.Select(Function(x) x.T))
             Return Ddl(result)
+        End Function
+
+        Private Shared Function IsStr(ByVal toks As List(Of Token), ByVal index As Integer) As Boolean
+            Return index >= 0 AndAlso toks(index).K = Kind.Str
         End Function
 
         Private Shared Function CastType(ByVal t As String) As String
@@ -221,79 +224,6 @@ Namespace Global.System.Data.OleDb
             parts.Add(s.Substring(start))
             Return parts
         End Function
-
-        ''' <summary>
-        ''' Jet takes a name that is no column as a parameter. The entity INSERTs are written as
-        ''' "INSERT INTO t (,a,b ) VALUES( a b )" and the UPDATEs as "SET ,a=a,b=b WHERE id=?",
-        ''' with one command parameter per name: when the command holds that many more parameters
-        ''' than the text has placeholders, those names become placeholders.
-        ''' </summary>
-        Private Shared Sub NamesAsParameters(ByVal toks As List(Of Token), ByVal missing As Integer)
-            Dim first As Integer = NextSolid(toks, 0)
-            If first < 0 Then Return
-            Dim verb As String = toks(first).T.ToUpperInvariant()
-            If verb = "INSERT" Then
-                Dim v As Integer = toks.FindIndex(Function(t) t.K = Kind.Word AndAlso t.T.ToUpperInvariant() = "VALUES")
-                If v < 0 Then Return
-                Dim open As Integer = NextSolid(toks, v + 1)
-                If open < 0 OrElse toks(open).T <> "(" Then Return
-                Dim close As Integer = EndOfLevel(toks, open + 1)
-                Dim items As New List(Of Integer)
-                For j As Integer = open + 1 To close - 1
-                    Select Case toks(j).K
-                        Case Kind.Word, Kind.Bracket : items.Add(j)
-                        Case Kind.Space
-                        Case Else
-                            If toks(j).T <> "," Then Return
-                    End Select
-                Next
-                If items.Count <> missing Then Return
-                ' the column list: drop empty entries such as the leading comma
-                Dim colOpen As Integer = toks.FindIndex(Function(t) t.T = "(")
-                If colOpen >= 0 AndAlso colOpen < v Then
-                    Dim colClose As Integer = EndOfLevel(toks, colOpen + 1)
-                    Dim lastSolid As String = "("
-                    Dim j As Integer = colOpen + 1
-                    While j < colClose
-                        If toks(j).K <> Kind.Space Then
-                            If toks(j).T = "," AndAlso (lastSolid = "(" OrElse lastSolid = ",") Then
-                                toks(j) = New Token(Kind.Space, " ")
-                            Else
-                                lastSolid = toks(j).T
-                            End If
-                        End If
-                        j += 1
-                    End While
-                    If lastSolid = "," Then
-                        For k As Integer = colClose - 1 To colOpen + 1 Step -1
-                            If toks(k).T = "," Then toks(k) = New Token(Kind.Space, " ") : Exit For
-                        Next
-                    End If
-                End If
-                For n As Integer = items.Count - 1 To 0 Step -1
-                    toks(items(n)) = New Token(Kind.Param, "?")
-                    If n > 0 AndAlso toks(PrevSolid(toks, items(n) - 1)).T <> "," Then toks.Insert(items(n), New Token(Kind.Sym, ","))
-                Next
-            ElseIf verb = "UPDATE" Then
-                Dim pairs As New List(Of Integer)
-                For j As Integer = 0 To toks.Count - 1
-                    If toks(j).T <> "=" Then Continue For
-                    Dim l As Integer = PrevSolid(toks, j - 1)
-                    Dim r As Integer = NextSolid(toks, j + 1)
-                    If l < 0 OrElse r < 0 Then Continue For
-                    If (toks(l).K = Kind.Word OrElse toks(l).K = Kind.Bracket) AndAlso toks(r).K = toks(l).K AndAlso
-                       String.Equals(toks(l).T, toks(r).T, StringComparison.OrdinalIgnoreCase) Then pairs.Add(r)
-                Next
-                If pairs.Count <> missing Then Return
-                For Each r As Integer In pairs
-                    toks(r) = New Token(Kind.Param, "?")
-                Next
-                ' "SET  ,a=a": drop the comma before the first entry
-                Dim setAt As Integer = toks.FindIndex(Function(t) t.K = Kind.Word AndAlso t.T.ToUpperInvariant() = "SET")
-                Dim afterSet As Integer = If(setAt >= 0, NextSolid(toks, setAt + 1), -1)
-                If afterSet >= 0 AndAlso toks(afterSet).T = "," Then toks(afterSet) = New Token(Kind.Space, " ")
-            End If
-        End Sub
 
         ''' <summary>
         ''' "UPDATE t SET t.a = 1": SQLite takes no table name before the columns of the SET list.

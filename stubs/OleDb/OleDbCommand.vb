@@ -56,9 +56,12 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
 
+        ''' <summary>The first column of the first row; whole numbers that fit come back as Integer, as Access gives a Long.</summary>
         Public Function ExecuteScalar() As Object
             Using cmd As SqliteCommand = BuildCommand()
-                Return cmd.ExecuteScalar()
+                Dim v As Object = cmd.ExecuteScalar()
+                If TypeOf v Is Long AndAlso CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue Then Return CInt(v)
+                Return v
             End Using
         End Function
 
@@ -87,10 +90,11 @@ Namespace Global.System.Data.OleDb
             ' reads the whole table, as Jet does.
             If AccessSql.IsPlainName(text) Then text = "SELECT * FROM [" & text.Trim().Trim("["c, "]"c) & "]"
             Dim order As List(Of Integer) = Nothing
-            Dim sql As String = AccessSql.Translate(text, m_Parameters.Count, order)
+            Dim sql As String = AccessSql.Translate(text, order)
             Dim cmd As New SqliteCommand(sql, Connection.Inner)
             If Transaction IsNot Nothing AndAlso Transaction.Inner IsNot Nothing Then cmd.Transaction = Transaction.Inner
-            cmd.CommandTimeout = 30
+            ' seconds to wait while another connection holds the file locked
+            cmd.CommandTimeout = 10
             For Each index As Integer In order
                 If index >= m_Parameters.Count Then
                     Throw New InvalidOperationException("No value given for one or more required parameters.")

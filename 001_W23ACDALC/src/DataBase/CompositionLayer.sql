@@ -2,7 +2,8 @@
 -- database file from this script the first time the program opens a missing CompositionLayer.mdb.
 -- Tables and columns: what the entity classes (W23ACEntity: table name, GetObjName, OleDbType)
 -- and the SQL of the data-access code read and write. Dates are stored as text
--- 'yyyy-MM-dd HH:mm:ss'; Yes/No as -1/0; text compares without regard to case, as in Access.
+-- 'yyyy-MM-dd HH:mm:ss'; Yes/No as -1/0; text compares without regard to case and numbers start
+-- at 0, as in a table made in Access.
 -- Every connection the code makes opens DatabaseSetup.DBPath (this file), so every table is here.
 
 CREATE TABLE [A20AC_DETD] (
@@ -32,21 +33,21 @@ CREATE TABLE [A20AC_GENM] (
   [FlagN1] TEXT COLLATE NOCASE,
   [FlagN2] TEXT COLLATE NOCASE,
   [FLG_N2] TEXT COLLATE NOCASE,
-  [flag_n1] INT
+  [flag_n1] INT DEFAULT 0
 );
 
 CREATE TABLE [Address] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MasterId] INT,
+  [MasterId] INT DEFAULT 0,
   [Line1] TEXT COLLATE NOCASE,
   [Line2] TEXT COLLATE NOCASE,
   [City] TEXT COLLATE NOCASE,
   [Pin] TEXT COLLATE NOCASE,
-  [CountryID] INT,
-  [StateId] INT,
+  [CountryID] INT DEFAULT 0,
+  [StateId] INT DEFAULT 0,
   [StateDetail] TEXT COLLATE NOCASE,
   [District] TEXT COLLATE NOCASE,
-  [delFlag] INT,
+  [delFlag] INT DEFAULT 0,
   [Fax] TEXT COLLATE NOCASE,
   [email] TEXT COLLATE NOCASE,
   [PhoneCode] TEXT COLLATE NOCASE,
@@ -57,44 +58,44 @@ CREATE TABLE [Address] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE,
-  [CompanyId] INT,
-  [DirectorID] INT,
-  [DirectorMasterId] INT,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0,
+  [CompanyId] INT DEFAULT 0,
+  [DirectorID] INT DEFAULT 0,
+  [DirectorMasterId] INT DEFAULT 0,
   [LinkedTable] TEXT COLLATE NOCASE,
-  [auditor_id] INT
+  [auditor_id] INT DEFAULT 0
 );
 
 CREATE TABLE [AdminCCPromoterHoldingInd] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [regid] INT
+  [regid] INT DEFAULT 0
 );
 
 CREATE TABLE [AdminGroupHoldingInd] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [regid] INT
+  [regid] INT DEFAULT 0
 );
 
 CREATE TABLE [AdminSignInfo] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [regid] INT
+  [regid] INT DEFAULT 0
 );
 
 CREATE TABLE [ADT1_AuditorDetails] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuditorId] CURRENCY,
+  [AuditorId] CURRENCY DEFAULT 0,
   [PeriodForm] DATETIME,
   [PeriodTo] DATETIME,
   [NoofFYear] DATETIME,
-  [auditorsection3g] CURRENCY,
-  [MasterID] INT,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY,
+  [auditorsection3g] CURRENCY DEFAULT 0,
+  [MasterID] INT DEFAULT 0,
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
@@ -103,48 +104,59 @@ CREATE TABLE [ADT1_AuditorDetails] (
 
 CREATE TABLE [AltS_NextPayment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ShareAllotmentId] INT,
-  [AuthcapialMasterId] INT,
-  [ApplicantMasterId] INT,
-  [NPay_ICSlb_Serial] INT,
-  [ModeofPayment] INT,
-  [NextPayment_PayAmt] DOUBLE,
-  [NP_ICSL_PayDate] INT,
+  [ShareAllotmentId] INT DEFAULT 0,
+  [AuthcapialMasterId] INT DEFAULT 0,
+  [ApplicantMasterId] INT DEFAULT 0,
+  [NPay_ICSlb_Serial] INT DEFAULT 0,
+  [ModeofPayment] INT DEFAULT 0,
+  [NextPayment_PayAmt] DOUBLE DEFAULT 0,
+  [NP_ICSL_PayDate] INT DEFAULT 0,
   [NextPayment_PayDetails] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [Delflag] INT
+  [Delflag] INT DEFAULT 0
 );
 
 CREATE TABLE [AltS_PaidStatus] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ShareAllotmentId] INT,
-  [AuthcapMastId] INT,
-  [ShareApplicantMastId] INT,
-  [ICSlb_IsPaid] INT,
-  [ICSlb_Serial] INT,
-  [ICSlb_Atpr_PayRate] INT,
-  [ICSlb_Prmi_PayRate] INT,
-  [ICSlb_AtPr_PableAmt] DOUBLE,
-  [ICSlb_Prmi_PableAmt] DOUBLE,
-  [ICSlb_Sum_PableAmt] DOUBLE,
-  [ICSlb_PaidAmt] DOUBLE,
-  [ICSlb_DueAmt] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [ShareAllotmentId] INT DEFAULT 0,
+  [AuthcapMastId] INT DEFAULT 0,
+  [ShareApplicantMastId] INT DEFAULT 0,
+  [ICSlb_IsPaid] INT DEFAULT 0,
+  [ICSlb_Serial] INT DEFAULT 0,
+  [ICSlb_Atpr_PayRate] INT DEFAULT 0,
+  [ICSlb_Prmi_PayRate] INT DEFAULT 0,
+  [ICSlb_AtPr_PableAmt] DOUBLE DEFAULT 0,
+  [ICSlb_Prmi_PableAmt] DOUBLE DEFAULT 0,
+  [ICSlb_Sum_PableAmt] DOUBLE DEFAULT 0,
+  [ICSlb_PaidAmt] DOUBLE DEFAULT 0,
+  [ICSlb_DueAmt] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [Delflag] INT
+  [Delflag] INT DEFAULT 0
+);
+
+CREATE TABLE [AOC4_SBN] (
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Data] TEXT COLLATE NOCASE,
+  [Fyear] INT DEFAULT 0,
+  [Elementname] TEXT COLLATE NOCASE,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0
 );
 
 CREATE TABLE [Aoc4Party] (
@@ -154,14 +166,14 @@ CREATE TABLE [Aoc4Party] (
   [contract] TEXT COLLATE NOCASE,
   [Duration] TEXT COLLATE NOCASE,
   [DateApprobal] TEXT COLLATE NOCASE,
-  [Amountpaid] DOUBLE,
+  [Amountpaid] DOUBLE DEFAULT 0,
   [specialdate] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [EAocFyear] TEXT COLLATE NOCASE,
-  [EAocId] INT,
+  [EAocId] INT DEFAULT 0,
   [EPartyCode] TEXT COLLATE NOCASE
 );
 
@@ -172,37 +184,42 @@ CREATE TABLE [AocPartyTras] (
   [contract] TEXT COLLATE NOCASE,
   [Duration] TEXT COLLATE NOCASE,
   [DateApprobal] TEXT COLLATE NOCASE,
-  [Amountpaid] DOUBLE,
+  [Amountpaid] DOUBLE DEFAULT 0,
   [specialdate] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [TAocFyear] TEXT COLLATE NOCASE,
-  [TAocId] INT
+  [TAocId] INT DEFAULT 0
+);
+
+CREATE TABLE [AppClient] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [ClientName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [ApplcantFolio] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ApplicantMasterId] INT,
-  [ShareLedgerFolioId] INT,
-  [AuthcapmastId] INT,
+  [ApplicantMasterId] INT DEFAULT 0,
+  [ShareLedgerFolioId] INT DEFAULT 0,
+  [AuthcapmastId] INT DEFAULT 0,
   [ShrfolioNo] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [Flagc3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [ApplicantMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [CategoryOfApplicant] TEXT COLLATE NOCASE,
-  [IncaseofDirectorOrOthr] INT,
-  [DirectorMasId] INT,
+  [IncaseofDirectorOrOthr] INT DEFAULT 0,
+  [DirectorMasId] INT DEFAULT 0,
   [IncaseofApplCatOther] TEXT COLLATE NOCASE,
   [CIN] TEXT COLLATE NOCASE,
   [UniqueIdentNo] TEXT COLLATE NOCASE,
@@ -211,28 +228,35 @@ CREATE TABLE [ApplicantMaster] (
   [Occupation] TEXT COLLATE NOCASE,
   [Qualification] TEXT COLLATE NOCASE,
   [Nationality] TEXT COLLATE NOCASE,
-  [MemberisMinor] INT,
+  [MemberisMinor] INT DEFAULT 0,
   [NameofMinorGuard] TEXT COLLATE NOCASE,
   [PANNo] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [DelFlag] INT
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [Application] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ApplicationName] TEXT COLLATE NOCASE,
-  [Code] INT
+  [Code] INT DEFAULT 0
+);
+
+CREATE TABLE [AppRegistration] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
 CREATE TABLE [AsseesseeLogin] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [AssesseeID] INT DEFAULT 0,
+  [LoginID] INT DEFAULT 0,
+  [DisplayName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Assesse] (
@@ -241,44 +265,52 @@ CREATE TABLE [Assesse] (
 
 CREATE TABLE [Assessee] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [AssesseeID] INT DEFAULT 0,
+  [LoginID] INT DEFAULT 0,
   [DisplayName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [AuditorAddress] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuditorMasterId] INT,
-  [AddressID] INT
+  [AuditorMasterId] INT DEFAULT 0,
+  [AddressID] INT DEFAULT 0
 );
 
 CREATE TABLE [AuditorComment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [comments] TEXT COLLATE NOCASE,
   [TagName] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [Fyear] INT,
-  [DelFlag] INT,
+  [Fyear] INT DEFAULT 0,
+  [DelFlag] INT DEFAULT 0,
   [frmtype] TEXT COLLATE NOCASE,
   [awas_year] TEXT COLLATE NOCASE,
   [fm_type] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [AuditorMaster] (
-  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [display_name] TEXT COLLATE NOCASE
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [auditor_name] TEXT COLLATE NOCASE,
+  [display_name] TEXT COLLATE NOCASE,
+  [auditor_category] INT DEFAULT 0,
+  [membership_num] TEXT COLLATE NOCASE,
+  [PanNo] TEXT COLLATE NOCASE,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [AudTenureDetaisADT1] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [PersonAppointedAuditor] TEXT COLLATE NOCASE,
-  [FYear] CURRENCY,
-  [EndFYear] CURRENCY,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] INT,
-  [MasterID] INT,
+  [FYear] CURRENCY DEFAULT 0,
+  [EndFYear] CURRENCY DEFAULT 0,
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [MasterID] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
@@ -289,20 +321,20 @@ CREATE TABLE [AudTenureDetaisADT1] (
 CREATE TABLE [AuthCapitalMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [shrclassname] TEXT COLLATE NOCASE,
-  [shrtype] INT,
-  [equshrsubtype] INT,
-  [prefshrsubtype] INT,
+  [shrtype] INT DEFAULT 0,
+  [equshrsubtype] INT DEFAULT 0,
+  [prefshrsubtype] INT DEFAULT 0,
   [prefshrotherspecify] TEXT COLLATE NOCASE,
-  [NoofShare] DOUBLE,
-  [Nomvaluepershr] DOUBLE,
-  [totalamount] DOUBLE,
-  [Meetingdate] INT,
+  [NoofShare] DOUBLE DEFAULT 0,
+  [Nomvaluepershr] DOUBLE DEFAULT 0,
+  [totalamount] DOUBLE DEFAULT 0,
+  [Meetingdate] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [AuthorisedCapital] (
@@ -311,16 +343,16 @@ CREATE TABLE [AuthorisedCapital] (
 
 CREATE TABLE [Autofill] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [LabelCol] INT,
-  [AfterRow] INT,
-  [AfterCol] INT,
-  [AutoFillFlag] INT
+  [LabelCol] INT DEFAULT 0,
+  [AfterRow] INT DEFAULT 0,
+  [AfterCol] INT DEFAULT 0,
+  [AutoFillFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [Board_Board] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [IsActive] TEXT COLLATE NOCASE,
-  [MasterId] INT
+  [MasterId] INT DEFAULT 0
 );
 
 CREATE TABLE [Board_Master] (
@@ -339,10 +371,10 @@ CREATE TABLE [BoardMaster] (
   [ActiveOnUpToDate] DATETIME,
   [IsActive] TEXT COLLATE NOCASE,
   [IsNewEntry] TEXT COLLATE NOCASE,
-  [SubBoardId] INT,
-  [fyear] INT,
+  [SubBoardId] INT DEFAULT 0,
+  [fyear] INT DEFAULT 0,
   [fyear0] TEXT COLLATE NOCASE,
-  [srno] INT
+  [srno] INT DEFAULT 0
 );
 
 CREATE TABLE [BoardMeetingFolio] (
@@ -369,14 +401,14 @@ CREATE TABLE [CapitalStructure] (
 
 CREATE TABLE [Cert] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Cert_DataId] INT,
+  [Cert_DataId] INT DEFAULT 0,
   [data] TEXT COLLATE NOCASE,
   [info_Cert] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Cert_time] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Cert_Id] INT,
+  [Cert_Id] INT DEFAULT 0,
   [Cert_time] TEXT COLLATE NOCASE
 );
 
@@ -386,15 +418,15 @@ CREATE TABLE [CertData] (
   [CertObj] TEXT COLLATE NOCASE,
   [CertPwd] TEXT COLLATE NOCASE,
   [FileName] TEXT COLLATE NOCASE,
-  [DelFlag] INT,
-  [UserID] INT,
+  [DelFlag] INT DEFAULT 0,
+  [UserID] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [Cert_Id] INT,
-  [Comp_Id] INT,
+  [Cert_Id] INT DEFAULT 0,
+  [Comp_Id] INT DEFAULT 0,
   [CompanyMaster] TEXT COLLATE NOCASE,
   [DIN] TEXT COLLATE NOCASE,
   [DName] TEXT COLLATE NOCASE,
@@ -406,58 +438,58 @@ CREATE TABLE [CertInfo] (
   [Name] TEXT COLLATE NOCASE,
   [SerialNo] TEXT COLLATE NOCASE,
   [IssuerName] TEXT COLLATE NOCASE,
-  [ValidFrom] DOUBLE,
-  [ValidTo] DOUBLE,
+  [ValidFrom] DOUBLE DEFAULT 0,
+  [ValidTo] DOUBLE DEFAULT 0,
   [email] TEXT COLLATE NOCASE,
   [RowData] TEXT COLLATE NOCASE,
-  [CertID] INT,
-  [DelFlag] INT,
-  [UserID] INT,
+  [CertID] INT DEFAULT 0,
+  [DelFlag] INT DEFAULT 0,
+  [UserID] INT DEFAULT 0,
   [CertPwd] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [Cert_Id] INT,
-  [Serial_no] INT
+  [Cert_Id] INT DEFAULT 0,
+  [Serial_no] INT DEFAULT 0
 );
 
 CREATE TABLE [CHG_7] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [<li field='Id'><input type='Hidden' id='_li_Id' /> </li>] INT,
-  [<li field='S_No'><label id='_lbl_S_No'>Sr.No</label> <input type='text' id='_txt_S_No' /></li>] INT,
+  [<li field='Id'><input type='Hidden' id='_li_Id' /> </li>] INT DEFAULT 0,
+  [<li field='S_No'><label id='_lbl_S_No'>Sr.No</label> <input type='text' id='_txt_S_No' /></li>] INT DEFAULT 0,
   [<li field='ChargeId'><label id='_lbl_ChargeId'>Charge Id</label> <input type='text' id='_txt_ChargeId' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Creation'> <label id='_lbl_Date_Creation'>Date of Creation</label><input type='text' id='_txt_Date_Creation' /></li>] DOUBLE,
-  [<li field='Date_Ragistrion'><label id='_lbl_Date_Ragistrion'>Date of Registration</label> <input type='text' id='_txt_Date_Ragistrion' /></li>] DOUBLE,
+  [<li field='Date_Creation'> <label id='_lbl_Date_Creation'>Date of Creation</label><input type='text' id='_txt_Date_Creation' /></li>] DOUBLE DEFAULT 0,
+  [<li field='Date_Ragistrion'><label id='_lbl_Date_Ragistrion'>Date of Registration</label> <input type='text' id='_txt_Date_Ragistrion' /></li>] DOUBLE DEFAULT 0,
   [<li field='Short_Dec_pro_Chrg'><label id='_lbl_Short_Dec_pro_Chrg'>Short Description of Prop Charge</label> <input type='text' id='_txt_Short_Dec_pro_Chrg' /></li>] TEXT COLLATE NOCASE,
   [<li field='Period'><label id='_lbl_Period'>Period</label> <input type='text' id='_txt_Period' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Amount'> <label id='_lbl_Amount'>Amount Secured by Cahrge</label> <input type='text' id='_txt_Amount' /></li>] DOUBLE,
+  [<li field='Amount'> <label id='_lbl_Amount'>Amount Secured by Cahrge</label> <input type='text' id='_txt_Amount' /></li>] DOUBLE DEFAULT 0,
   [<li field='Name'> <label id='_lbl_Name'>Name of Secured</label> <input type='text' id='_txt_Name' /></li>] TEXT COLLATE NOCASE,
   [<li field='Address'> <label id='_lbl_Address'>Credit Address</label><input type='text' id='_txt_Address' /></li>] TEXT COLLATE NOCASE,
   [<li field='Term_Condition'> <label id='_lbl_Term_Condition'>Term and Codition</label> <input type='text' id='_txt_Term_Condition' /></li>] TEXT COLLATE NOCASE,
   [<li field='Deciprition'><label id='_lbl_Deciprition'>Decription</label> <input type='text' id='_txt_Deciprition' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Modification'><label id='_lbl_Date_Modification'> Date of Modification</label> <input type='text' id='_txt_Date_Modification' /></li>] DOUBLE,
-  [<li field='Date_Modification_reg'> <label id='_lbl_Date_Modification_reg'>Date of Modification regis</label><input type='text' id='_txt_Date_Modification_reg' /></li>] DOUBLE,
+  [<li field='Date_Modification'><label id='_lbl_Date_Modification'> Date of Modification</label> <input type='text' id='_txt_Date_Modification' /></li>] DOUBLE DEFAULT 0,
+  [<li field='Date_Modification_reg'> <label id='_lbl_Date_Modification_reg'>Date of Modification regis</label><input type='text' id='_txt_Date_Modification_reg' /></li>] DOUBLE DEFAULT 0,
   [<li field='Desciprition_Modify'> <label id='_lbl_Desciprition_Modify'>Description of Modif </label><input type='text' id='_txt_Desciprition_Modify' /></li>] TEXT COLLATE NOCASE,
   [<li field='Particular_Modify'><label id='_lbl_Particular_Modify'>Particular of Modifi</label> <input type='text' id='_txt_Particular_Modify' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Satisfication'><label id='_lbl_Date_Satisfication'>Date of Satisfication </label><input type='text' id='_txt_Date_Satisfication' /></li>] DOUBLE,
-  [<li field='Date_reg_Satisfication'> <label id='_lbl_Date_reg_Satisfication'>Date of registration Satisf</label> <input type='text' id='_txt_Date_reg_Satisfication' /></li>] DOUBLE,
-  [<li field='Delay_Date'> <label id='_lbl_Delay_Date'>Delay in Filling </label> <input type='text' id='_txt_Delay_Date' /></li>] DOUBLE,
+  [<li field='Date_Satisfication'><label id='_lbl_Date_Satisfication'>Date of Satisfication </label><input type='text' id='_txt_Date_Satisfication' /></li>] DOUBLE DEFAULT 0,
+  [<li field='Date_reg_Satisfication'> <label id='_lbl_Date_reg_Satisfication'>Date of registration Satisf</label> <input type='text' id='_txt_Date_reg_Satisfication' /></li>] DOUBLE DEFAULT 0,
+  [<li field='Delay_Date'> <label id='_lbl_Delay_Date'>Delay in Filling </label> <input type='text' id='_txt_Delay_Date' /></li>] DOUBLE DEFAULT 0,
   [<li field='Delay_Fact'> <label id='_lbl_Delay_Fact'>Factor of Delay </label><input type='text' id='_txt_Delay_Fact' /></li>] TEXT COLLATE NOCASE,
   [<li field='Reasion_Delay'> <label id='_lbl_Reasion_Delay'>Reason For delay of Filling </label><input type='text' id='_txt_Reasion_Delay' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Fyear'><label id='_lbl_Fyear'> F.Year</label> <input type='text' id='_txt_Fyear' /></li>] INT,
+  [<li field='Fyear'><label id='_lbl_Fyear'> F.Year</label> <input type='text' id='_txt_Fyear' /></li>] INT DEFAULT 0,
   [<li field='FlagC1'><label id='_lbl_FlagC1'>Flag C1</label> <input type='text' id='_txt_FlagC1' /></li>] TEXT COLLATE NOCASE,
   [<li field='FlagC2'><label id='_lbl_FlagC2'>Flag C2</label> <input type='text' id='_txt_FlagC2' /></li>] TEXT COLLATE NOCASE,
   [<li field='FlagC3'><label id='_lbl_FlagC3'>Flag C3</label> <input type='text' id='_txt_FlagC3' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagN1'><label id='_lbl_FlagN1'>Flag N1</label><input type='text' id='_txt_FlagN1' /></li>] DOUBLE,
-  [<li field='FlagN2'><label id='_lbl_FlagN2'>Flag N2</label> <input type='text' id='_txt_FlagN2' /></li>] DOUBLE,
-  [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE
+  [<li field='FlagN1'><label id='_lbl_FlagN1'>Flag N1</label><input type='text' id='_txt_FlagN1' /></li>] DOUBLE DEFAULT 0,
+  [<li field='FlagN2'><label id='_lbl_FlagN2'>Flag N2</label> <input type='text' id='_txt_FlagN2' /></li>] DOUBLE DEFAULT 0,
+  [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [City] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CityId] INT,
+  [CityId] INT DEFAULT 0,
   [CityName] TEXT COLLATE NOCASE
 );
 
@@ -473,13 +505,13 @@ CREATE TABLE [CLASSTABLE] (
 
 CREATE TABLE [CmDocMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DOCID] INT,
+  [DOCID] INT DEFAULT 0,
   [DOCNAME] TEXT COLLATE NOCASE,
   [DOCORDER] TEXT COLLATE NOCASE,
   [DOCPATH] TEXT COLLATE NOCASE,
   [FORMCODE] TEXT COLLATE NOCASE,
-  [FORMNO] INT,
-  [FYEAR] INT,
+  [FORMNO] INT DEFAULT 0,
+  [FYEAR] INT DEFAULT 0,
   [TXDFORMNAME] TEXT COLLATE NOCASE
 );
 
@@ -489,19 +521,19 @@ CREATE TABLE [CmTxDo] (
   [DocName] TEXT COLLATE NOCASE,
   [Document] BLOB,
   [Extention] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FYear] INT,
-  [DOCID] INT
+  [FYear] INT DEFAULT 0,
+  [DOCID] INT DEFAULT 0
 );
 
 CREATE TABLE [Code_Detail_Tbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CodeId] INT,
+  [CodeId] INT DEFAULT 0,
   [MasterCode] TEXT COLLATE NOCASE,
   [MasterTable] TEXT COLLATE NOCASE,
   [NewColumnName] TEXT COLLATE NOCASE
@@ -512,7 +544,7 @@ CREATE TABLE [Code_Tbl] (
   [ColumnName] TEXT COLLATE NOCASE,
   [FieldLength] TEXT COLLATE NOCASE,
   [MasterName] TEXT COLLATE NOCASE,
-  [Status] INT
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [ComapnyDataTable] (
@@ -530,8 +562,11 @@ CREATE TABLE [CommiteeMember] (
 );
 
 CREATE TABLE [Company] (
-  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Status] INT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyName] TEXT COLLATE NOCASE,
+  [DisplayName] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [Company_Profile] (
@@ -539,12 +574,15 @@ CREATE TABLE [Company_Profile] (
 );
 
 CREATE TABLE [CompanyList] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyName] TEXT COLLATE NOCASE,
+  [DisplayName] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [CompanyMast] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AddressId] INT,
+  [AddressId] INT DEFAULT 0,
   [CompFY] TEXT COLLATE NOCASE,
   [CompanyName] TEXT COLLATE NOCASE
 );
@@ -575,14 +613,14 @@ CREATE TABLE [DepositAmount_Form_DPT3] (
 
 CREATE TABLE [DesignationMas] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [D] TEXT COLLATE NOCASE,
   [Designation] TEXT COLLATE NOCASE,
-  [IsActive] TEXT COLLATE NOCASE
+  [IsActive] TEXT COLLATE NOCASE,
+  [D] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Designer_Mas] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Rev_No] INT
+  [Rev_No] INT DEFAULT 0
 );
 
 CREATE TABLE [DesignerMas] (
@@ -592,16 +630,16 @@ CREATE TABLE [DesignerMas] (
 
 CREATE TABLE [DetlSpecBnkNotes] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [SpecBnkNote] DOUBLE,
-  [OtherDenoNote] DOUBLE,
-  [TotAmt] DOUBLE,
+  [SpecBnkNote] DOUBLE DEFAULT 0,
+  [OtherDenoNote] DOUBLE DEFAULT 0,
+  [TotAmt] DOUBLE DEFAULT 0,
   [TagName] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [Fyear] INT,
-  [Delflag] INT,
+  [Fyear] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [frmtype] TEXT COLLATE NOCASE
 );
 
@@ -613,19 +651,19 @@ CREATE TABLE [DirCorrespAdd] (
 
 CREATE TABLE [DirecorAddDetail] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MasterId] DOUBLE,
-  [Citizen] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [ResidentalAdd] DOUBLE,
-  [CertificateMasterId] DOUBLE
+  [MasterId] DOUBLE DEFAULT 0,
+  [Citizen] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [ResidentalAdd] DOUBLE DEFAULT 0,
+  [CertificateMasterId] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [DirectorAddress] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DirectorMasterId] INT,
-  [AddressId] INT
+  [DirectorMasterId] INT DEFAULT 0,
+  [AddressId] INT DEFAULT 0
 );
 
 CREATE TABLE [DirectorMast] (
@@ -634,21 +672,21 @@ CREATE TABLE [DirectorMast] (
   [FName] TEXT COLLATE NOCASE,
   [MName] TEXT COLLATE NOCASE,
   [LName] TEXT COLLATE NOCASE,
-  [DesignationID] INT,
+  [DesignationID] INT DEFAULT 0,
   [PAN] TEXT COLLATE NOCASE,
   [PassPortNo] TEXT COLLATE NOCASE,
-  [DOB] INT,
-  [Gender] INT,
-  [Flag_N1] INT,
-  [Flag_N2] INT,
-  [Flag_N3] INT,
+  [DOB] INT DEFAULT 0,
+  [Gender] INT DEFAULT 0,
+  [Flag_N1] INT DEFAULT 0,
+  [Flag_N2] INT DEFAULT 0,
+  [Flag_N3] INT DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
   [Flag_C4] TEXT COLLATE NOCASE,
   [Flag_C5] TEXT COLLATE NOCASE,
   [Flag_C6] TEXT COLLATE NOCASE,
-  [Flag_N4] DOUBLE,
+  [Flag_N4] DOUBLE DEFAULT 0,
   [Flag_C7] TEXT COLLATE NOCASE,
   [Flag_C8] TEXT COLLATE NOCASE,
   [OcupationArea] TEXT COLLATE NOCASE,
@@ -660,11 +698,11 @@ CREATE TABLE [DirectorMast] (
   [FlagC13] TEXT COLLATE NOCASE,
   [FlagC14] TEXT COLLATE NOCASE,
   [FlagC15] TEXT COLLATE NOCASE,
-  [DateCessation] DOUBLE,
-  [DateResignation] DOUBLE,
-  [DateChangeDesignation] DOUBLE,
-  [AddressID] INT,
-  [DirectorID] INT,
+  [DateCessation] DOUBLE DEFAULT 0,
+  [DateResignation] DOUBLE DEFAULT 0,
+  [DateChangeDesignation] DOUBLE DEFAULT 0,
+  [AddressID] INT DEFAULT 0,
+  [DirectorID] INT DEFAULT 0,
   [ResignationDate] DATETIME,
   [Name] TEXT COLLATE NOCASE
 );
@@ -684,7 +722,7 @@ CREATE TABLE [DocumentSummary_CHG4] (
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
   [ElementName] TEXT COLLATE NOCASE,
-  [FixedValue] DOUBLE,
+  [FixedValue] DOUBLE DEFAULT 0,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
@@ -697,7 +735,7 @@ CREATE TABLE [DocumentSummary_INC1] (
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
   [ElementName] TEXT COLLATE NOCASE,
-  [FixedValue] DOUBLE,
+  [FixedValue] DOUBLE DEFAULT 0,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
@@ -710,7 +748,7 @@ CREATE TABLE [DocumentSummary_MGT14] (
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
   [ElementName] TEXT COLLATE NOCASE,
-  [FixedValue] DOUBLE,
+  [FixedValue] DOUBLE DEFAULT 0,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
@@ -723,13 +761,13 @@ CREATE TABLE [DocumentSummaryfyear] (
 
 CREATE TABLE [Employee] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Empid] INT,
+  [Empid] INT DEFAULT 0,
   [active] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [EmployeeReg] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompanyId] INT
+  [CompanyId] INT DEFAULT 0
 );
 
 CREATE TABLE [EquityShareBreakup] (
@@ -747,8 +785,8 @@ CREATE TABLE [EquityShareBreakup] (
 CREATE TABLE [Errormessage_Tbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Application] TEXT COLLATE NOCASE,
-  [Code] INT,
-  [ErrorID] INT,
+  [Code] INT DEFAULT 0,
+  [ErrorID] INT DEFAULT 0,
   [ErrorId_Type] TEXT COLLATE NOCASE,
   [ErrorMessage] TEXT COLLATE NOCASE,
   [Errortype] TEXT COLLATE NOCASE,
@@ -757,7 +795,7 @@ CREATE TABLE [Errormessage_Tbl] (
 
 CREATE TABLE [ErrorType] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Code] INT,
+  [Code] INT DEFAULT 0,
   [Description] TEXT COLLATE NOCASE
 );
 
@@ -765,45 +803,45 @@ CREATE TABLE [FIIdetailMGT7] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Inve_Name] TEXT COLLATE NOCASE,
   [Address] TEXT COLLATE NOCASE,
-  [DateOfIncrop] INT,
+  [DateOfIncrop] INT DEFAULT 0,
   [CountryofIncrop] TEXT COLLATE NOCASE,
-  [Noofshare] DOUBLE,
-  [Persentofshare] DOUBLE,
-  [Fyear] INT,
-  [IsDeleted] INT,
+  [Noofshare] DOUBLE DEFAULT 0,
+  [Persentofshare] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [IsDeleted] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [FinacialPosition] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Units] TEXT COLLATE NOCASE,
-  [CurrYear] DOUBLE,
-  [PreYear_1] DOUBLE,
-  [PreYear_2] DOUBLE,
-  [Fyear] INT,
+  [CurrYear] DOUBLE DEFAULT 0,
+  [PreYear_1] DOUBLE DEFAULT 0,
+  [PreYear_2] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Financial_Parameters] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [TagName] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [Fyear] INT,
-  [Delflag] INT,
+  [Fyear] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [SupplementType] TEXT COLLATE NOCASE
 );
 
@@ -813,11 +851,11 @@ CREATE TABLE [FinancialTag] (
   [ElementName] TEXT COLLATE NOCASE,
   [ParentElementName] TEXT COLLATE NOCASE,
   [RoleName] TEXT COLLATE NOCASE,
-  [Amount] DOUBLE,
-  [FYear] INT,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
+  [FYear] INT DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
@@ -826,9 +864,9 @@ CREATE TABLE [FinancialTag] (
 
 CREATE TABLE [Form1] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
@@ -836,12 +874,12 @@ CREATE TABLE [Form1] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE,
-  [Form1_id] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0,
+  [Form1_id] INT DEFAULT 0
 );
 
 CREATE TABLE [Form10B] (
@@ -857,7 +895,7 @@ CREATE TABLE [Form10B] (
 
 CREATE TABLE [Form18] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FlagN1] INT
+  [FlagN1] INT DEFAULT 0
 );
 
 CREATE TABLE [Form18_2] (
@@ -870,30 +908,30 @@ CREATE TABLE [form1_2] (
 
 CREATE TABLE [form1_dir_Compdetails] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Cityid] INT,
-  [SectorId] INT,
-  [Stateid] INT
+  [Cityid] INT DEFAULT 0,
+  [SectorId] INT DEFAULT 0,
+  [Stateid] INT DEFAULT 0
 );
 
 CREATE TABLE [Form1_Director] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [CIN] TEXT COLLATE NOCASE,
   [CompanyName] TEXT COLLATE NOCASE,
-  [IsDirector] INT,
-  [IsParmoter] INT,
-  [IsShowDetails] INT,
-  [DirectorId] INT,
+  [IsDirector] INT DEFAULT 0,
+  [IsParmoter] INT DEFAULT 0,
+  [IsShowDetails] INT DEFAULT 0,
+  [DirectorId] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FlagN4] INT,
-  [FlagN5] INT,
-  [Form1_Parmoterdetail_Id] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FlagN4] INT DEFAULT 0,
+  [FlagN5] INT DEFAULT 0,
+  [Form1_Parmoterdetail_Id] INT DEFAULT 0
 );
 
 CREATE TABLE [Form1_DtlsOfArticles] (
@@ -912,8 +950,8 @@ CREATE TABLE [Form1_DtlsOfArticles] (
   [FlagN3] TEXT COLLATE NOCASE,
   [FlagN4] TEXT COLLATE NOCASE,
   [FlagN5] TEXT COLLATE NOCASE,
-  [Form1_2_Id] INT,
-  [MasterId] INT
+  [Form1_2_Id] INT DEFAULT 0,
+  [MasterId] INT DEFAULT 0
 );
 
 CREATE TABLE [Form1_DtlsOfPromoters] (
@@ -1003,8 +1041,8 @@ CREATE TABLE [Form1_DtlsOfPromoters] (
   [FlagN3] TEXT COLLATE NOCASE,
   [FlagN4] TEXT COLLATE NOCASE,
   [FlagN5] TEXT COLLATE NOCASE,
-  [Form1_2_Id] INT,
-  [MasterId] INT
+  [Form1_2_Id] INT DEFAULT 0,
+  [MasterId] INT DEFAULT 0
 );
 
 CREATE TABLE [Form1_tbl2] (
@@ -1017,17 +1055,17 @@ CREATE TABLE [Form1_tbl2] (
   [DataInput5] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [DelFlag] DOUBLE,
-  [Formid] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [DelFlag] DOUBLE DEFAULT 0,
+  [Formid] INT DEFAULT 0
 );
 
 CREATE TABLE [Form1A] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
@@ -1035,18 +1073,18 @@ CREATE TABLE [Form1A] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Form1A_Promoters] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [Category] TEXT COLLATE NOCASE,
   [DIN_PAN] TEXT COLLATE NOCASE,
@@ -1084,9 +1122,9 @@ CREATE TABLE [Form2] (
 
 CREATE TABLE [Form23_Liquidator] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
@@ -1100,19 +1138,19 @@ CREATE TABLE [Form23_Liquidator] (
   [Type] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [DELETED] TEXT COLLATE NOCASE,
-  [Data_Form23_ID] INT
+  [Data_Form23_ID] INT DEFAULT 0
 );
 
 CREATE TABLE [Form2_Cash] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] DOUBLE,
-  [FrmType] DOUBLE,
+  [FYear] DOUBLE DEFAULT 0,
+  [FrmType] DOUBLE DEFAULT 0,
   [DateOfAllotment] TEXT COLLATE NOCASE,
   [DateOfPassingShrHldrReso] TEXT COLLATE NOCASE,
   [SRNOfFormMGT_14] TEXT COLLATE NOCASE,
@@ -1189,11 +1227,11 @@ CREATE TABLE [Form2_Cash] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Form2_NonCash] (
@@ -1300,8 +1338,8 @@ CREATE TABLE [Form32] (
   [_FlagN3] TEXT COLLATE NOCASE,
   [_FlagN4] TEXT COLLATE NOCASE,
   [_FlagN5] TEXT COLLATE NOCASE,
-  [B_ID] INT,
-  [FYear] INT
+  [B_ID] INT DEFAULT 0,
+  [FYear] INT DEFAULT 0
 );
 
 CREATE TABLE [Form32_DirDtls] (
@@ -1401,68 +1439,68 @@ CREATE TABLE [Form5_2] (
 CREATE TABLE [Form8] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ACCRED] TEXT COLLATE NOCASE,
-  [FLAGN1] INT
+  [FLAGN1] INT DEFAULT 0
 );
 
 CREATE TABLE [Form8_2] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [CERTDATE] DATETIME,
   [FILEPATH] TEXT COLLATE NOCASE,
-  [FLAGN4] INT,
+  [FLAGN4] INT DEFAULT 0,
   [FORMTYPE] TEXT COLLATE NOCASE,
-  [FYEAR] INT
+  [FYEAR] INT DEFAULT 0
 );
 
 CREATE TABLE [Form_AOC4] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [DataInput] TEXT COLLATE NOCASE,
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
   [AocFyear] TEXT COLLATE NOCASE,
-  [FAocId] INT
+  [FAocId] INT DEFAULT 0
 );
 
 CREATE TABLE [Form_MGT_15] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0
 );
 
 CREATE TABLE [Form_SH7] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FlagN1] INT,
+  [FlagN1] INT DEFAULT 0,
   [Notes] TEXT COLLATE NOCASE,
   [date] DATETIME
 );
 
 CREATE TABLE [FormADT_1] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Fyear] CURRENCY,
+  [Fyear] CURRENCY DEFAULT 0,
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [DataInput3] TEXT COLLATE NOCASE,
-  [Delflag] INT,
-  [MasterRecID] INT,
+  [Delflag] INT DEFAULT 0,
+  [MasterRecID] INT DEFAULT 0,
   [TagId] TEXT COLLATE NOCASE,
   [DataInput4] TEXT COLLATE NOCASE,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0
 );
 
 CREATE TABLE [FormatSetting] (
@@ -1470,7 +1508,7 @@ CREATE TABLE [FormatSetting] (
   [dateformat] TEXT COLLATE NOCASE,
   [timeformat] TEXT COLLATE NOCASE,
   [txtformat] TEXT COLLATE NOCASE,
-  [CompanyId] DOUBLE,
+  [CompanyId] DOUBLE DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
@@ -1484,48 +1522,48 @@ CREATE TABLE [FormOfShares] (
 CREATE TABLE [Frm1AProposedDirector] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Frm_Type] TEXT COLLATE NOCASE,
-  [DirMasterID] INT,
+  [DirMasterID] INT DEFAULT 0,
   [IsDeleted] TEXT COLLATE NOCASE,
   [Flagc4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Frm_AOC4Ex] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [CsrProject] TEXT COLLATE NOCASE,
-  [FType] INT,
+  [FType] INT DEFAULT 0,
   [Sector] TEXT COLLATE NOCASE,
   [LocalArea] TEXT COLLATE NOCASE,
-  [Amount] DOUBLE,
-  [AmountSpent] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
+  [AmountSpent] DOUBLE DEFAULT 0,
   [camulativereport] TEXT COLLATE NOCASE,
   [ModeAmount] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FrmAocFyear] TEXT COLLATE NOCASE,
-  [FrmAocId] INT
+  [FrmAocId] INT DEFAULT 0
 );
 
 CREATE TABLE [frmMGT7] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [DataInput] TEXT COLLATE NOCASE,
   [TagId] TEXT COLLATE NOCASE,
-  [IsDeleted] INT,
+  [IsDeleted] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [From_DPT3] (
@@ -1541,7 +1579,7 @@ CREATE TABLE [From_DPT3] (
 CREATE TABLE [GeneralInformationNewTbl] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Data] TEXT COLLATE NOCASE,
-  [MCAFyear] DOUBLE,
+  [MCAFyear] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
   [FlagN1] TEXT COLLATE NOCASE,
   [FlagN2] TEXT COLLATE NOCASE
@@ -1549,16 +1587,16 @@ CREATE TABLE [GeneralInformationNewTbl] (
 
 CREATE TABLE [GroupDetailAudit] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [NetSales] DOUBLE,
-  [covered] INT,
-  [Delflag] INT,
+  [NetSales] DOUBLE DEFAULT 0,
+  [covered] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FYear] INT,
-  [ProductId] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FYear] INT DEFAULT 0,
+  [ProductId] INT DEFAULT 0
 );
 
 CREATE TABLE [GroupMaster] (
@@ -1581,51 +1619,54 @@ CREATE TABLE [INV_BMOV] (
 
 CREATE TABLE [IssuedCapitalMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapID] INT,
-  [shrIssuedate] INT,
-  [totalshrIssued] DOUBLE,
-  [totalshrissueothcash] DOUBLE,
-  [SIssuedCap_PType] INT,
-  [fullpaidup_atpar] DOUBLE,
-  [fullpaidup_prm] DOUBLE,
-  [applamount_atpar] DOUBLE,
-  [applamount_prm] DOUBLE,
-  [allotamount_atpar] DOUBLE,
-  [allotamount_prm] DOUBLE,
-  [Istcallamt_atpar] DOUBLE,
-  [IIndcallamt_prm] DOUBLE,
-  [IIndcallamt_atpar] DOUBLE,
-  [Istcallamt_prm] DOUBLE,
-  [IIIcallamt_prm] DOUBLE,
-  [IIIcallamt_atpar] DOUBLE,
+  [AuthcapID] INT DEFAULT 0,
+  [shrIssuedate] INT DEFAULT 0,
+  [totalshrIssued] DOUBLE DEFAULT 0,
+  [totalshrissueothcash] DOUBLE DEFAULT 0,
+  [SIssuedCap_PType] INT DEFAULT 0,
+  [fullpaidup_atpar] DOUBLE DEFAULT 0,
+  [fullpaidup_prm] DOUBLE DEFAULT 0,
+  [applamount_atpar] DOUBLE DEFAULT 0,
+  [applamount_prm] DOUBLE DEFAULT 0,
+  [allotamount_atpar] DOUBLE DEFAULT 0,
+  [allotamount_prm] DOUBLE DEFAULT 0,
+  [Istcallamt_atpar] DOUBLE DEFAULT 0,
+  [IIndcallamt_prm] DOUBLE DEFAULT 0,
+  [IIndcallamt_atpar] DOUBLE DEFAULT 0,
+  [Istcallamt_prm] DOUBLE DEFAULT 0,
+  [IIIcallamt_prm] DOUBLE DEFAULT 0,
+  [IIIcallamt_atpar] DOUBLE DEFAULT 0,
   [SIssuedCap_IssueDetails] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Login] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [LoginName] TEXT COLLATE NOCASE,
+  [LoginPassword] TEXT COLLATE NOCASE,
+  [DateCreated] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [LoginPWSetting] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [PWSetting] INT,
-  [PWStrength] INT,
+  [PWSetting] INT DEFAULT 0,
+  [PWStrength] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [DelFlag] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [M20AC_LEDGER] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [FLG_N1] TEXT COLLATE NOCASE,
-  [fyear] INT
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [Master_Form_DPT3] (
@@ -1634,14 +1675,14 @@ CREATE TABLE [Master_Form_DPT3] (
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [DataInput3] TEXT COLLATE NOCASE,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0
 );
 
 CREATE TABLE [MasterDetail1_23] (
@@ -1651,7 +1692,7 @@ CREATE TABLE [MasterDetail1_23] (
   [ElementName] TEXT COLLATE NOCASE,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
-  [SrNo] INT
+  [SrNo] INT DEFAULT 0
 );
 
 CREATE TABLE [MasterDetail2_CHG1] (
@@ -1663,7 +1704,7 @@ CREATE TABLE [MasterDetail2_CHG1] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1676,7 +1717,7 @@ CREATE TABLE [MasterDetail_20B] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1689,7 +1730,7 @@ CREATE TABLE [MasterDetail_23AC] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1702,7 +1743,7 @@ CREATE TABLE [MasterDetail_23AC_fyear] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1715,7 +1756,7 @@ CREATE TABLE [MasterDetail_23B] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1728,7 +1769,7 @@ CREATE TABLE [MasterDetail_66] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1741,7 +1782,7 @@ CREATE TABLE [MasterDetail_ADT1] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1754,7 +1795,7 @@ CREATE TABLE [MasterDetail_CHG1] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1767,7 +1808,7 @@ CREATE TABLE [MasterDetail_CHG4] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1780,7 +1821,7 @@ CREATE TABLE [MasterDetail_DIR12] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1793,7 +1834,7 @@ CREATE TABLE [MasterDetail_DIR3] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1806,7 +1847,7 @@ CREATE TABLE [MasterDetail_DIR3KYC] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1819,7 +1860,7 @@ CREATE TABLE [MasterDetail_DPT3] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1830,7 +1871,7 @@ CREATE TABLE [MasterDetail_fyear] (
   [DataType] TEXT COLLATE NOCASE,
   [Elementname] TEXT COLLATE NOCASE,
   [Mandatory] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [Templatetype] TEXT COLLATE NOCASE,
   [WidthPattern] TEXT COLLATE NOCASE
 );
@@ -1844,7 +1885,7 @@ CREATE TABLE [MasterDetail_GNL2] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1857,7 +1898,7 @@ CREATE TABLE [MasterDetail_GNL3] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1870,7 +1911,7 @@ CREATE TABLE [MasterDetail_INC29] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1883,7 +1924,7 @@ CREATE TABLE [MasterDetail_INC_1] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1896,7 +1937,7 @@ CREATE TABLE [MasterDetail_INC_22] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1909,7 +1950,7 @@ CREATE TABLE [MasterDetail_MGT14] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1922,7 +1963,7 @@ CREATE TABLE [MasterDetail_MGT15] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1935,7 +1976,7 @@ CREATE TABLE [MasterDetail_PAS3] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1948,7 +1989,7 @@ CREATE TABLE [MasterDetail_SH7] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [Tooltip] TEXT COLLATE NOCASE,
   [WidthPattern] TEXT COLLATE NOCASE
 );
@@ -1962,7 +2003,7 @@ CREATE TABLE [MasterDetailIFSC_INC_22] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1986,7 +2027,7 @@ CREATE TABLE [MasterDetailSHA_GNL2] (
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
   [SchemeName] TEXT COLLATE NOCASE,
-  [SrNo] INT,
+  [SrNo] INT DEFAULT 0,
   [WidthPattern] TEXT COLLATE NOCASE
 );
 
@@ -1996,10 +2037,10 @@ CREATE TABLE [MasterFormADT_1] (
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [DataInput3] TEXT COLLATE NOCASE,
-  [FYear] INT,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY,
+  [FYear] INT DEFAULT 0,
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
@@ -2013,15 +2054,19 @@ CREATE TABLE [Meetmain_Word] (
 
 CREATE TABLE [MeetResollist] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ResolutionID] CURRENCY,
-  [MeetmasterId] CURRENCY,
-  [Fyear] CURRENCY,
+  [ResolutionID] CURRENCY DEFAULT 0,
+  [MeetmasterId] CURRENCY DEFAULT 0,
+  [Fyear] CURRENCY DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0
+);
+
+CREATE TABLE [MGT4_directors_AdditionalDetails] (
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
 CREATE TABLE [Mode_of_Disposal_Master] (
@@ -2036,34 +2081,34 @@ CREATE TABLE [NameOfChargeHolder_Master] (
 
 CREATE TABLE [NodeData] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [TempNodeDataId] DOUBLE,
+  [TempNodeDataId] DOUBLE DEFAULT 0,
   [TagData] BLOB,
   [TagDesc] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [DelFlag] DOUBLE,
-  [ParentTagID] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [DelFlag] DOUBLE DEFAULT 0,
+  [ParentTagID] INT DEFAULT 0
 );
 
 CREATE TABLE [NodeTagData] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [TempNodeDataId] DOUBLE,
+  [TempNodeDataId] DOUBLE DEFAULT 0,
   [TagData] BLOB,
   [TagDesc] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [DelFlag] DOUBLE,
-  [ParentTagID] INT,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [DelFlag] DOUBLE DEFAULT 0,
+  [ParentTagID] INT DEFAULT 0,
   [Position] TEXT COLLATE NOCASE,
-  [TempNodeID] INT
+  [TempNodeID] INT DEFAULT 0
 );
 
 CREATE TABLE [notes_tags] (
@@ -2073,14 +2118,14 @@ CREATE TABLE [notes_tags] (
   [ParentElementName] TEXT COLLATE NOCASE,
   [RoleName] TEXT COLLATE NOCASE,
   [Data] MEMO COLLATE NOCASE,
-  [YYear] INT,
+  [YYear] INT DEFAULT 0,
   [Flag_S1] BLOB,
   [Flag_S2] TEXT COLLATE NOCASE,
   [Flag_S3] TEXT COLLATE NOCASE,
-  [Flag_N1] INT,
-  [Flag_N2] INT,
-  [Flag_N3] INT,
-  [FYear] INT,
+  [Flag_N1] INT DEFAULT 0,
+  [Flag_N2] INT DEFAULT 0,
+  [Flag_N3] INT DEFAULT 0,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE
 );
 
@@ -2088,32 +2133,32 @@ CREATE TABLE [OtherInvite] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [DelegateName] TEXT COLLATE NOCASE,
   [DelegateDesing] TEXT COLLATE NOCASE,
-  [Desgindate] CURRENCY,
-  [FYear] CURRENCY,
+  [Desgindate] CURRENCY DEFAULT 0,
+  [FYear] CURRENCY DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] CURRENCY,
-  [FlagN2] CURRENCY,
-  [FlagN3] CURRENCY,
-  [MeetmasterId] CURRENCY
+  [FlagN1] CURRENCY DEFAULT 0,
+  [FlagN2] CURRENCY DEFAULT 0,
+  [FlagN3] CURRENCY DEFAULT 0,
+  [MeetmasterId] CURRENCY DEFAULT 0
 );
 
 CREATE TABLE [PaidUpShareCapital] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapialMasterID] INT,
-  [PaidUpVal] DOUBLE,
-  [PaidUpTotal] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [AuthcapialMasterID] INT DEFAULT 0,
+  [PaidUpVal] DOUBLE DEFAULT 0,
+  [PaidUpTotal] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [ShareType] INT,
-  [NoofShared] DOUBLE
+  [ShareType] INT DEFAULT 0,
+  [NoofShared] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [PrefixMaster] (
@@ -2122,56 +2167,58 @@ CREATE TABLE [PrefixMaster] (
 
 CREATE TABLE [Presentation] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [TaxonomyType] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [product_group_details] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ProductId] INT,
-  [ProductCategory] INT,
-  [Delflag] INT,
+  [ProductId] INT DEFAULT 0,
+  [ProductCategory] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [flagC1] TEXT COLLATE NOCASE,
   [flagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [tblPrdGrpId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [tblPrdGrpId] INT DEFAULT 0
 );
 
 CREATE TABLE [ProductGroupMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [productCode] TEXT COLLATE NOCASE,
   [ProductName] TEXT COLLATE NOCASE,
-  [productCode] TEXT COLLATE NOCASE
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [ProductMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ProductName] TEXT COLLATE NOCASE,
-  [ProductGroupDetailsId] INT,
-  [Delflag] INT,
-  [Fyear] INT,
+  [ProductGroupDetailsId] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [PrdGrpDetId] INT,
-  [prodId] INT,
-  [tblPrdGrpId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [PrdGrpDetId] INT DEFAULT 0,
+  [prodId] INT DEFAULT 0,
+  [tblPrdGrpId] INT DEFAULT 0
 );
 
 CREATE TABLE [ProductQuantitativeInfo] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Unit] TEXT COLLATE NOCASE,
-  [CurrYearVal] DOUBLE,
-  [PrevYearVal] DOUBLE,
-  [Fyear] INT,
-  [ProductId] INT,
+  [CurrYearVal] DOUBLE DEFAULT 0,
+  [PrevYearVal] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [ProductId] INT DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [ProductSchemeMaster] (
@@ -2193,27 +2240,27 @@ CREATE TABLE [PurposeOfResolution_Master] (
 
 CREATE TABLE [ReconIndirectTax] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AssessableValue] DOUBLE,
-  [ExciseDuty] DOUBLE,
-  [ServiceTax] DOUBLE,
-  [Cess] DOUBLE,
-  [Vat] DOUBLE,
+  [AssessableValue] DOUBLE DEFAULT 0,
+  [ExciseDuty] DOUBLE DEFAULT 0,
+  [ServiceTax] DOUBLE DEFAULT 0,
+  [Cess] DOUBLE DEFAULT 0,
+  [Vat] DOUBLE DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
-  [Fyear] INT,
-  [PreYear_1] DOUBLE,
-  [PreYear_2] DOUBLE,
+  [Fyear] INT DEFAULT 0,
+  [PreYear_1] DOUBLE DEFAULT 0,
+  [PreYear_2] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [RegionTbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [RegionName] TEXT COLLATE NOCASE,
-  [regionid] INT
+  [regionid] INT DEFAULT 0
 );
 
 CREATE TABLE [Register] (
@@ -2230,67 +2277,67 @@ CREATE TABLE [Registration] (
 
 CREATE TABLE [RegistrationInformation] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [UsageCount] INT,
-  [UsersCount] INT
+  [UsageCount] INT DEFAULT 0,
+  [UsersCount] INT DEFAULT 0
 );
 
 CREATE TABLE [Resolution_Mas] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ResName] TEXT COLLATE NOCASE,
   [Desc] TEXT COLLATE NOCASE,
-  [TypeMasId] DOUBLE,
+  [TypeMasId] DOUBLE DEFAULT 0,
   [ResData] BLOB,
-  [Delflag] DOUBLE,
+  [Delflag] DOUBLE DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
-  [Flag_N1] DOUBLE,
-  [Flag_N2] DOUBLE,
-  [Flag_N3] DOUBLE,
-  [Rev_No] INT
+  [Flag_N1] DOUBLE DEFAULT 0,
+  [Flag_N2] DOUBLE DEFAULT 0,
+  [Flag_N3] DOUBLE DEFAULT 0,
+  [Rev_No] INT DEFAULT 0
 );
 
 CREATE TABLE [Resolution_Type_Mas] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ResName] TEXT COLLATE NOCASE,
   [Desc] TEXT COLLATE NOCASE,
-  [Delflag] DOUBLE,
+  [Delflag] DOUBLE DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
-  [Flag_N1] DOUBLE,
-  [Flag_N2] DOUBLE,
-  [Flag_N3] DOUBLE,
-  [Rev_No] INT
+  [Flag_N1] DOUBLE DEFAULT 0,
+  [Flag_N2] DOUBLE DEFAULT 0,
+  [Flag_N3] DOUBLE DEFAULT 0,
+  [Rev_No] INT DEFAULT 0
 );
 
 CREATE TABLE [ResolutionMas] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ResName] TEXT COLLATE NOCASE,
   [Desc] TEXT COLLATE NOCASE,
-  [TypeMasId] DOUBLE,
+  [TypeMasId] DOUBLE DEFAULT 0,
   [ResData] BLOB,
-  [Delflag] DOUBLE,
+  [Delflag] DOUBLE DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
-  [Flag_N1] DOUBLE,
-  [Flag_N2] DOUBLE,
-  [Flag_N3] DOUBLE,
-  [ResolutionTypeID] INT
+  [Flag_N1] DOUBLE DEFAULT 0,
+  [Flag_N2] DOUBLE DEFAULT 0,
+  [Flag_N3] DOUBLE DEFAULT 0,
+  [ResolutionTypeID] INT DEFAULT 0
 );
 
 CREATE TABLE [ResolutionTypeMas] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ResName] TEXT COLLATE NOCASE,
   [Desc] TEXT COLLATE NOCASE,
-  [Delflag] DOUBLE,
+  [Delflag] DOUBLE DEFAULT 0,
   [Flag_C1] TEXT COLLATE NOCASE,
   [Flag_C2] TEXT COLLATE NOCASE,
   [Flag_C3] TEXT COLLATE NOCASE,
-  [Flag_N1] DOUBLE,
-  [Flag_N2] DOUBLE,
-  [Flag_N3] DOUBLE
+  [Flag_N1] DOUBLE DEFAULT 0,
+  [Flag_N2] DOUBLE DEFAULT 0,
+  [Flag_N3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [ROC_Master_23] (
@@ -2304,24 +2351,24 @@ CREATE TABLE [RTFTab] (
 
 CREATE TABLE [SBMeet] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapialMasterId] INT,
+  [AuthcapialMasterId] INT DEFAULT 0,
   [BoardMeetingNumber] TEXT COLLATE NOCASE,
-  [DateofBoardMeeting] INT,
-  [DateofAllotment] INT,
-  [TotShrAllot] DOUBLE,
-  [ActualShrAllot] DOUBLE,
-  [SBMeet_CIsSingleMultpl] INT,
-  [SBMeet_NoofSharePerCertif] INT,
+  [DateofBoardMeeting] INT DEFAULT 0,
+  [DateofAllotment] INT DEFAULT 0,
+  [TotShrAllot] DOUBLE DEFAULT 0,
+  [ActualShrAllot] DOUBLE DEFAULT 0,
+  [SBMeet_CIsSingleMultpl] INT DEFAULT 0,
+  [SBMeet_NoofSharePerCertif] INT DEFAULT 0,
   [SBMeet_Alt_Details] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [Delflag] INT
+  [Delflag] INT DEFAULT 0
 );
 
 CREATE TABLE [Scheme_AOC_4] (
@@ -2355,7 +2402,7 @@ CREATE TABLE [Section_30A] (
 
 CREATE TABLE [SectorTbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [SectorId] INT,
+  [SectorId] INT DEFAULT 0,
   [SectorName] TEXT COLLATE NOCASE
 );
 
@@ -2364,7 +2411,7 @@ CREATE TABLE [SH7_MA_TableDetail] (
   [Attibutes] TEXT COLLATE NOCASE,
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
-  [DefaultValue] DOUBLE,
+  [DefaultValue] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
@@ -2376,7 +2423,7 @@ CREATE TABLE [SH7_MP_TableDetail] (
   [Attibutes] TEXT COLLATE NOCASE,
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
-  [DefaultValue] DOUBLE,
+  [DefaultValue] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
@@ -2388,7 +2435,7 @@ CREATE TABLE [SH7_SEBIMaster] (
   [Attibutes] TEXT COLLATE NOCASE,
   [Children] TEXT COLLATE NOCASE,
   [DataType] TEXT COLLATE NOCASE,
-  [DefaultValue] DOUBLE,
+  [DefaultValue] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
   [Mandatory] TEXT COLLATE NOCASE,
   [MasterNamespace] TEXT COLLATE NOCASE,
@@ -2402,7 +2449,7 @@ CREATE TABLE [SH_10] (
 
 CREATE TABLE [SH_2] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DocumentNo] INT
+  [DocumentNo] INT DEFAULT 0
 );
 
 CREATE TABLE [SH_3] (
@@ -2411,64 +2458,64 @@ CREATE TABLE [SH_3] (
 
 CREATE TABLE [Share_Allotment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ShareBoardMeetingId] INT,
-  [AuthcapialMasterId] INT,
-  [ShareAppMasterId] INT,
-  [SAlt_RowSerial] INT,
-  [IsShareAlloted] INT,
+  [ShareBoardMeetingId] INT DEFAULT 0,
+  [AuthcapialMasterId] INT DEFAULT 0,
+  [ShareAppMasterId] INT DEFAULT 0,
+  [SAlt_RowSerial] INT DEFAULT 0,
+  [IsShareAlloted] INT DEFAULT 0,
   [FolioNumber] TEXT COLLATE NOCASE,
-  [DateofAllotment] INT,
-  [ShareAllotted] DOUBLE,
+  [DateofAllotment] INT DEFAULT 0,
+  [ShareAllotted] DOUBLE DEFAULT 0,
   [DistintiveNoFrom] TEXT COLLATE NOCASE,
   [DistintiveNoTo] TEXT COLLATE NOCASE,
-  [SAltd_CIsSingMultpl] INT,
-  [SAltd_NoofCertific] INT,
-  [SAltd_NoofSharePerCertific] INT,
-  [SAltd_NoofShareInEndCertific] INT,
-  [SAltd_Amt_PType] INT,
-  [SAltd_Amt_Premi] DOUBLE,
-  [SAltd_Amt_Pable] DOUBLE,
-  [SAltd_Amt_Paid] DOUBLE,
-  [SAltd_Amt_Due] DOUBLE,
-  [SAltd_Amt_Adj_Cal] DOUBLE,
-  [SAltd_Amt_IfRefund] DOUBLE,
-  [SAltd_Amt_Premi_1Cal] DOUBLE,
-  [SAltd_Amt_Pable_1Cal] DOUBLE,
-  [SAltd_Amt_Premi_2Cal] DOUBLE,
-  [SAltd_Amt_Pable_2Cal] DOUBLE,
-  [SAltd_Amt_Premi_3Cal] DOUBLE,
-  [SAltd_Amt_Pable_3Cal] DOUBLE,
+  [SAltd_CIsSingMultpl] INT DEFAULT 0,
+  [SAltd_NoofCertific] INT DEFAULT 0,
+  [SAltd_NoofSharePerCertific] INT DEFAULT 0,
+  [SAltd_NoofShareInEndCertific] INT DEFAULT 0,
+  [SAltd_Amt_PType] INT DEFAULT 0,
+  [SAltd_Amt_Premi] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Pable] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Paid] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Due] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Adj_Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_IfRefund] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Premi_1Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Pable_1Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Premi_2Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Pable_2Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Premi_3Cal] DOUBLE DEFAULT 0,
+  [SAltd_Amt_Pable_3Cal] DOUBLE DEFAULT 0,
   [SAltd_Amt_PaidDetails] TEXT COLLATE NOCASE,
-  [SAltd_Amt_DueType] INT,
-  [SAltd_Amt_SHeld] DOUBLE,
-  [SAltd_Amt_PSHeld] DOUBLE,
+  [SAltd_Amt_DueType] INT DEFAULT 0,
+  [SAltd_Amt_SHeld] DOUBLE DEFAULT 0,
+  [SAltd_Amt_PSHeld] DOUBLE DEFAULT 0,
   [SAltd_Amt_LockperiodIfAny] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [Delflag] INT
+  [Delflag] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareAllotment] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ShareCategoryId] INT,
+  [ShareCategoryId] INT DEFAULT 0,
   [cnt] TEXT COLLATE NOCASE,
-  [recdshareauthid] INT
+  [recdshareauthid] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareAllotment_recd] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ShareCategoryId] INT
+  [ShareCategoryId] INT DEFAULT 0
 );
 
 CREATE TABLE [shareallotmentmaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [authcapitalno] INT
+  [authcapitalno] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareallotmentSR] (
@@ -2477,14 +2524,14 @@ CREATE TABLE [ShareallotmentSR] (
 
 CREATE TABLE [ShareApplicationMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [ApplicantMasterId] INT,
-  [IsShareAlloted] INT,
-  [SApl_RowSerial] INT,
+  [ApplicantMasterId] INT DEFAULT 0,
+  [IsShareAlloted] INT DEFAULT 0,
+  [SApl_RowSerial] INT DEFAULT 0,
   [ApplicationNo] TEXT COLLATE NOCASE,
-  [ApplcationDate] INT,
+  [ApplcationDate] INT DEFAULT 0,
   [Whethershareissued] TEXT COLLATE NOCASE,
   [Occupation] TEXT COLLATE NOCASE,
-  [IsMOA] INT,
+  [IsMOA] INT DEFAULT 0,
   [Category] TEXT COLLATE NOCASE,
   [CatPromoters] TEXT COLLATE NOCASE,
   [CatpubSharehold] TEXT COLLATE NOCASE,
@@ -2501,126 +2548,126 @@ CREATE TABLE [ShareApplicationMaster] (
   [Director] TEXT COLLATE NOCASE,
   [FirstApplicantName] TEXT COLLATE NOCASE,
   [FirstApplicantGurgian] TEXT COLLATE NOCASE,
-  [IsJointApplicant] INT,
+  [IsJointApplicant] INT DEFAULT 0,
   [JointApplicantName] TEXT COLLATE NOCASE,
   [Qualification] TEXT COLLATE NOCASE,
   [Nationality] TEXT COLLATE NOCASE,
-  [MemberisMinor] INT,
+  [MemberisMinor] INT DEFAULT 0,
   [NameofMinorGuardian] TEXT COLLATE NOCASE,
-  [DateofNomination] INT,
+  [DateofNomination] INT DEFAULT 0,
   [NameofNominee] TEXT COLLATE NOCASE,
   [AddressofNominee] TEXT COLLATE NOCASE,
-  [Categoryofshares] INT,
+  [Categoryofshares] INT DEFAULT 0,
   [ShareApplied] TEXT COLLATE NOCASE,
   [Modeofshareheld] TEXT COLLATE NOCASE,
   [DPNo] TEXT COLLATE NOCASE,
   [CustomerId] TEXT COLLATE NOCASE,
-  [SAppl_Amt_PType] INT,
-  [SAppl_Amt_Premi] DOUBLE,
-  [SAppl_Amt_Pable] DOUBLE,
-  [SAppl_Amt_Paid] DOUBLE,
-  [SAppl_Amt_Due] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [SAppl_Amt_PType] INT DEFAULT 0,
+  [SAppl_Amt_Premi] DOUBLE DEFAULT 0,
+  [SAppl_Amt_Pable] DOUBLE DEFAULT 0,
+  [SAppl_Amt_Paid] DOUBLE DEFAULT 0,
+  [SAppl_Amt_Due] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [DelFlag] INT
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareCapitalDetail] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [equshares] DOUBLE,
-  [prefshares] DOUBLE,
-  [totalamt] DOUBLE,
+  [equshares] DOUBLE DEFAULT 0,
+  [prefshares] DOUBLE DEFAULT 0,
+  [totalamt] DOUBLE DEFAULT 0,
   [TagName] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [Fyear] INT,
-  [Delflag] INT,
+  [Fyear] INT DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [frmtype] TEXT COLLATE NOCASE,
-  [Fyearid] INT,
+  [Fyearid] INT DEFAULT 0,
   [IncrDecr] TEXT COLLATE NOCASE,
   [formtype] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [ShareCaptlList_ShareAllotment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [remainshare] DOUBLE
+  [remainshare] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [ShareFolioSetting] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapialMasterId] INT,
-  [SFS_Serial] INT,
-  [MeetingDate] INT,
+  [AuthcapialMasterId] INT DEFAULT 0,
+  [SFS_Serial] INT DEFAULT 0,
+  [MeetingDate] INT DEFAULT 0,
   [ShareFolioNo] TEXT COLLATE NOCASE,
   [ShareCertificNo] TEXT COLLATE NOCASE,
   [ShareDistinctNo] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [DelFlag] INT
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareFolioTransfer] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthCapitalId] INT
+  [AuthCapitalId] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareIncreaseDecrease] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapialMasterId] INT,
-  [ShareValChangeType] INT,
-  [MeetingDate] INT,
-  [IncreaseOrDecreaseVal] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [AuthcapialMasterId] INT DEFAULT 0,
+  [ShareValChangeType] INT DEFAULT 0,
+  [MeetingDate] INT DEFAULT 0,
+  [IncreaseOrDecreaseVal] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [DelFlag] INT,
-  [Deptid] INT,
-  [IncrDicrNo] INT,
+  [DelFlag] INT DEFAULT 0,
+  [Deptid] INT DEFAULT 0,
+  [IncrDicrNo] INT DEFAULT 0,
   [UpTo] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [ShareLedgerFolio] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuthcapialMasterId] DOUBLE,
-  [ShareAllotmentId] DOUBLE,
-  [ApplicantMasterId] DOUBLE,
-  [SLf_RowSerial] DOUBLE,
-  [IsCertificAlloted] DOUBLE,
+  [AuthcapialMasterId] DOUBLE DEFAULT 0,
+  [ShareAllotmentId] DOUBLE DEFAULT 0,
+  [ApplicantMasterId] DOUBLE DEFAULT 0,
+  [SLf_RowSerial] DOUBLE DEFAULT 0,
+  [IsCertificAlloted] DOUBLE DEFAULT 0,
   [CertificNo] TEXT COLLATE NOCASE,
   [NoofShareInCertific] TEXT COLLATE NOCASE,
   [DistinctiveNoFrom] TEXT COLLATE NOCASE,
   [DistinctiveNoTo] TEXT COLLATE NOCASE,
   [DateofCertificIssued] DATETIME,
   [Certific_Details] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [Flagc4] TEXT COLLATE NOCASE,
-  [Delflag] DOUBLE,
-  [Amtpayble] DOUBLE,
-  [AmtPaid] DOUBLE,
-  [Amtdue] DOUBLE,
-  [ShareAuthCapitalId] INT
+  [Delflag] DOUBLE DEFAULT 0,
+  [Amtpayble] DOUBLE DEFAULT 0,
+  [AmtPaid] DOUBLE DEFAULT 0,
+  [Amtdue] DOUBLE DEFAULT 0,
+  [ShareAuthCapitalId] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareSchemeApp_Master] (
@@ -2636,11 +2683,11 @@ CREATE TABLE [SubsidiaryComp] (
   [CIN] TEXT COLLATE NOCASE,
   [S_SName] TEXT COLLATE NOCASE,
   [S_Section] TEXT COLLATE NOCASE,
-  [WhetherAttatched] INT,
-  [StartPeriod] INT,
-  [EndPeriod] INT,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
+  [WhetherAttatched] INT DEFAULT 0,
+  [StartPeriod] INT DEFAULT 0,
+  [EndPeriod] INT DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] TEXT COLLATE NOCASE
 );
 
@@ -2653,7 +2700,7 @@ CREATE TABLE [SubWorkType_Master] (
 CREATE TABLE [TagData] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [FIN_TAG_LEVEL] TEXT COLLATE NOCASE,
-  [FYear] INT
+  [FYear] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl1_tbl2] (
@@ -2674,21 +2721,21 @@ CREATE TABLE [Tbl_27INCArtcls] (
 
 CREATE TABLE [Tbl_29INCDirector] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MasterId] INT,
-  [DirId] INT,
+  [MasterId] INT DEFAULT 0,
+  [DirId] INT DEFAULT 0,
   [Wether] TEXT COLLATE NOCASE,
   [Nationality] TEXT COLLATE NOCASE,
   [RegNum] TEXT COLLATE NOCASE,
   [dirName] TEXT COLLATE NOCASE,
   [Address] TEXT COLLATE NOCASE,
   [Designation] TEXT COLLATE NOCASE,
-  [PreShareAmt] INT,
-  [Amount] DOUBLE,
+  [PreShareAmt] INT DEFAULT 0,
+  [Amount] DOUBLE DEFAULT 0,
   [Other] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_Address] (
@@ -2697,30 +2744,30 @@ CREATE TABLE [Tbl_Address] (
   [Line2] TEXT COLLATE NOCASE,
   [City] TEXT COLLATE NOCASE,
   [Pin] TEXT COLLATE NOCASE,
-  [StateId] INT,
-  [delFlag] INT,
+  [StateId] INT DEFAULT 0,
+  [delFlag] INT DEFAULT 0,
   [Fax] TEXT COLLATE NOCASE,
   [email] TEXT COLLATE NOCASE,
-  [CountryID] INT,
+  [CountryID] INT DEFAULT 0,
   [Phone] TEXT COLLATE NOCASE,
   [District] TEXT COLLATE NOCASE,
   [StateDetail] TEXT COLLATE NOCASE,
   [Mobile] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
   [PhoneCode] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [tbl_Attachments] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_Auditor] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_CMP_Master] (
@@ -2729,7 +2776,7 @@ CREATE TABLE [tbl_CMP_Master] (
 
 CREATE TABLE [tbl_debenturetranfer] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Regdate] INT,
+  [Regdate] INT DEFAULT 0,
   [TransferType] TEXT COLLATE NOCASE,
   [Numofshare] TEXT COLLATE NOCASE,
   [Amount] TEXT COLLATE NOCASE,
@@ -2744,9 +2791,9 @@ CREATE TABLE [tbl_debenturetranfer] (
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_Detail_Of_Material] (
@@ -2754,34 +2801,34 @@ CREATE TABLE [tbl_Detail_Of_Material] (
   [Description] TEXT COLLATE NOCASE,
   [Nature] TEXT COLLATE NOCASE,
   [Unit] TEXT COLLATE NOCASE,
-  [Rate] DOUBLE,
-  [Quantity] DOUBLE,
-  [Amount] DOUBLE,
-  [PreYear_1] DOUBLE,
-  [PreYear_2] DOUBLE,
-  [Product_Id] INT,
+  [Rate] DOUBLE DEFAULT 0,
+  [Quantity] DOUBLE DEFAULT 0,
+  [Amount] DOUBLE DEFAULT 0,
+  [PreYear_1] DOUBLE DEFAULT 0,
+  [PreYear_2] DOUBLE DEFAULT 0,
+  [Product_Id] INT DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [DetailType] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [tbl_detailsKMP] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DirId] INT,
+  [DirId] INT DEFAULT 0,
   [WethAttendAGM] TEXT COLLATE NOCASE,
-  [EquityNo] DOUBLE,
-  [Fyear] INT,
+  [EquityNo] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_DigiSignatureDtls] (
@@ -2790,49 +2837,49 @@ CREATE TABLE [tbl_DigiSignatureDtls] (
 
 CREATE TABLE [tbl_Directors_MBP1] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_DirothInformation] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MasteId] INT,
-  [Fyear] INT,
+  [MasteId] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [Name] TEXT COLLATE NOCASE,
   [CIN] TEXT COLLATE NOCASE,
   [designation] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [SubscriberMasterId] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [SubscriberMasterId] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_DirPsntAdd] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MasteId] INT,
-  [Years] INT,
-  [Month] INT,
+  [MasteId] INT DEFAULT 0,
+  [Years] INT DEFAULT 0,
+  [Month] INT DEFAULT 0,
   [PreviousAdd] TEXT COLLATE NOCASE,
-  [EqtNumSh] DOUBLE,
-  [EqtAmtSh] DOUBLE,
-  [PreNumSh] DOUBLE,
-  [PreAmtSh] DOUBLE,
+  [EqtNumSh] DOUBLE DEFAULT 0,
+  [EqtAmtSh] DOUBLE DEFAULT 0,
+  [PreNumSh] DOUBLE DEFAULT 0,
+  [PreAmtSh] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Tbl_docCompany] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ACCRED] TEXT COLLATE NOCASE,
-  [ANNO] INT,
-  [DOCNO] INT,
-  [MASTERID] INT
+  [ANNO] INT DEFAULT 0,
+  [DOCNO] INT DEFAULT 0,
+  [MASTERID] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FootNotes] (
@@ -2841,16 +2888,16 @@ CREATE TABLE [tbl_FootNotes] (
   [ParentElement_Name] TEXT COLLATE NOCASE,
   [RoleName] TEXT COLLATE NOCASE,
   [FootNoteData] MEMO COLLATE NOCASE,
-  [fyear] INT,
-  [Delflag] DOUBLE,
-  [DataCurrYear] DOUBLE,
-  [DataPreYear] DOUBLE,
+  [fyear] INT DEFAULT 0,
+  [Delflag] DOUBLE DEFAULT 0,
+  [DataCurrYear] DOUBLE DEFAULT 0,
+  [DataPreYear] DOUBLE DEFAULT 0,
   [FootNotePlainData] MEMO COLLATE NOCASE,
-  [PreYear_Flag] INT,
-  [FlagN1] INT,
-  [FlagN2] INT,
+  [PreYear_Flag] INT DEFAULT 0,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
   [FromYear] TEXT COLLATE NOCASE,
-  [TblID] INT,
+  [TblID] INT DEFAULT 0,
   [ToYear] TEXT COLLATE NOCASE,
   [int] TEXT COLLATE NOCASE
 );
@@ -2858,29 +2905,29 @@ CREATE TABLE [tbl_FootNotes] (
 CREATE TABLE [tbl_forgn_exchange] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [TagName] TEXT COLLATE NOCASE,
-  [Curr_period] DOUBLE,
-  [Pre_period] DOUBLE,
-  [Fyear] INT,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [Curr_period] DOUBLE DEFAULT 0,
+  [Pre_period] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [DelFlag] INT,
+  [DelFlag] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [tbl_Form17] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] DOUBLE,
+  [FYear] DOUBLE DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [tbl_Form17_2] (
@@ -2888,29 +2935,29 @@ CREATE TABLE [tbl_Form17_2] (
   [Frm17_title] TEXT COLLATE NOCASE,
   [FromYear] TEXT COLLATE NOCASE,
   [ToYear] TEXT COLLATE NOCASE,
-  [fyear] INT,
+  [fyear] INT DEFAULT 0,
   [int] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Tbl_Form8] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FLAGN1] INT
+  [FLAGN1] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_FormGNL2] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [fyear] INT,
+  [fyear] INT DEFAULT 0,
   [Frm_Type] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [Flagc4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0,
   [N1] TEXT COLLATE NOCASE
 );
 
@@ -2920,20 +2967,20 @@ CREATE TABLE [Tbl_FormGNL2_2] (
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [DataInput3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [Delflag] INT,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [DataInput4] TEXT COLLATE NOCASE,
   [A6] TEXT COLLATE NOCASE,
   [A7] TEXT COLLATE NOCASE,
-  [fyear] INT
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMBP1] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [NameOfCompany] TEXT COLLATE NOCASE,
   [NatureOfInterest] TEXT COLLATE NOCASE,
@@ -2947,8 +2994,8 @@ CREATE TABLE [tbl_FormMBP1] (
   [FlagN1] TEXT COLLATE NOCASE,
   [FlagN2] TEXT COLLATE NOCASE,
   [FlagN3] TEXT COLLATE NOCASE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMbp1_2] (
@@ -2960,54 +3007,54 @@ CREATE TABLE [tbl_FormMbp1_2] (
   [DataInput] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [DelFlag] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [DelFlag] DOUBLE DEFAULT 0,
   [FIa_S] TEXT COLLATE NOCASE,
   [Fie_S] TEXT COLLATE NOCASE,
-  [Flag_n2] INT,
-  [fyear] INT
+  [Flag_n2] INT DEFAULT 0,
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7_Debenture] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT,
-  [fyear] INT
+  [FY] INT DEFAULT 0,
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7_FIAdtl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7_FIIdtl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7_MD_Idtl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7_MG_Idtl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_FormMGT7Gen] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_ManagingDirector] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT
+  [FY] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_patiSubscriber] (
@@ -3017,40 +3064,40 @@ CREATE TABLE [Tbl_patiSubscriber] (
 CREATE TABLE [tbl_Production_COMPLIANCEQNTTYINFO] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Unit] TEXT COLLATE NOCASE,
-  [AnnualPro] DOUBLE,
-  [NetSaleQty] DOUBLE,
-  [NetSaleValue] DOUBLE,
-  [FYear] INT,
-  [ProductId] INT,
+  [AnnualPro] DOUBLE DEFAULT 0,
+  [NetSaleQty] DOUBLE DEFAULT 0,
+  [NetSaleValue] DOUBLE DEFAULT 0,
+  [FYear] INT DEFAULT 0,
+  [ProductId] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [DelFlag] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_Production_ProductRatioAnalysis] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Unit] TEXT COLLATE NOCASE,
-  [Quantity] DOUBLE,
-  [CurrYear] DOUBLE,
-  [PreYear] DOUBLE,
-  [Fyear] INT,
-  [ProductID] INT,
+  [Quantity] DOUBLE DEFAULT 0,
+  [CurrYear] DOUBLE DEFAULT 0,
+  [PreYear] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [ProductID] INT DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Tbl_PromoterMGT9] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Tbl_Rank] (
@@ -3059,22 +3106,22 @@ CREATE TABLE [Tbl_Rank] (
   [ISDIV] TEXT COLLATE NOCASE,
   [ISSB] TEXT COLLATE NOCASE,
   [ISSHOP] TEXT COLLATE NOCASE,
-  [MASTERID] INT,
+  [MASTERID] INT DEFAULT 0,
   [TAXCOLN] TEXT COLLATE NOCASE,
-  [TAXNO] INT,
-  [TPNO] INT
+  [TAXNO] INT DEFAULT 0,
+  [TPNO] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_ReconcillationStatement] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Rupees] DOUBLE,
-  [Fyear] INT,
+  [Rupees] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE
 );
 
@@ -3083,25 +3130,25 @@ CREATE TABLE [tbl_RegisterMBP] (
   [Nature_Tras] TEXT COLLATE NOCASE,
   [Person_Name] TEXT COLLATE NOCASE,
   [Person_Add] TEXT COLLATE NOCASE,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [Period] TEXT COLLATE NOCASE,
   [Porpose_Loan] TEXT COLLATE NOCASE,
-  [Premium_Loan] DOUBLE,
-  [date_Passing] DOUBLE,
-  [Rate] DOUBLE,
-  [Date_Mur] DOUBLE,
-  [Number_Sec] DOUBLE,
-  [Kind_Sec] DOUBLE,
-  [Nominal_Value] DOUBLE,
-  [Paid] DOUBLE,
-  [cost] DOUBLE,
-  [Date_Selling] DOUBLE,
-  [Selling_price] DOUBLE,
+  [Premium_Loan] DOUBLE DEFAULT 0,
+  [date_Passing] DOUBLE DEFAULT 0,
+  [Rate] DOUBLE DEFAULT 0,
+  [Date_Mur] DOUBLE DEFAULT 0,
+  [Number_Sec] DOUBLE DEFAULT 0,
+  [Kind_Sec] DOUBLE DEFAULT 0,
+  [Nominal_Value] DOUBLE DEFAULT 0,
+  [Paid] DOUBLE DEFAULT 0,
+  [cost] DOUBLE DEFAULT 0,
+  [Date_Selling] DOUBLE DEFAULT 0,
+  [Selling_price] DOUBLE DEFAULT 0,
   [Sing] TEXT COLLATE NOCASE,
   [Remark] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE
@@ -3109,30 +3156,30 @@ CREATE TABLE [tbl_RegisterMBP] (
 
 CREATE TABLE [tbl_RegisterMBP_3] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DateResoulation] DOUBLE,
-  [DateInvestment] DOUBLE,
+  [DateResoulation] DOUBLE DEFAULT 0,
+  [DateInvestment] DOUBLE DEFAULT 0,
   [NamePerson] TEXT COLLATE NOCASE,
   [Address] TEXT COLLATE NOCASE,
   [EmailId] TEXT COLLATE NOCASE,
   [PurposeInvestment] TEXT COLLATE NOCASE,
   [NameCompany] TEXT COLLATE NOCASE,
   [ClassSecurity] TEXT COLLATE NOCASE,
-  [NumberSecurity] DOUBLE,
+  [NumberSecurity] DOUBLE DEFAULT 0,
   [ClientIdentification] TEXT COLLATE NOCASE,
-  [Facevalue] DOUBLE,
-  [PaidUpvalue] DOUBLE,
-  [costAcusation] DOUBLE,
-  [DateDisposal] DOUBLE,
-  [NumDisSecurity] DOUBLE,
-  [SaleConsidration] DOUBLE,
-  [BalanceSecurity] DOUBLE,
+  [Facevalue] DOUBLE DEFAULT 0,
+  [PaidUpvalue] DOUBLE DEFAULT 0,
+  [costAcusation] DOUBLE DEFAULT 0,
+  [DateDisposal] DOUBLE DEFAULT 0,
+  [NumDisSecurity] DOUBLE DEFAULT 0,
+  [SaleConsidration] DOUBLE DEFAULT 0,
+  [BalanceSecurity] DOUBLE DEFAULT 0,
   [Remarks] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [tbl_RegisterMBP_4] (
@@ -3142,23 +3189,23 @@ CREATE TABLE [tbl_RegisterMBP_4] (
   [Relcompany] TEXT COLLATE NOCASE,
   [Term_Condition] TEXT COLLATE NOCASE,
   [whethertran] TEXT COLLATE NOCASE,
-  [Date_ofmeeting] DOUBLE,
-  [No_ofdirector] DOUBLE,
+  [Date_ofmeeting] DOUBLE DEFAULT 0,
+  [No_ofdirector] DOUBLE DEFAULT 0,
   [dir_viotfavior] TEXT COLLATE NOCASE,
   [dir_viotingaginest] TEXT COLLATE NOCASE,
   [dir_remaningnature] TEXT COLLATE NOCASE,
-  [date_ofNextmeeting] DOUBLE,
+  [date_ofNextmeeting] DOUBLE DEFAULT 0,
   [refernce_term] TEXT COLLATE NOCASE,
-  [amount_Of_Contract] DOUBLE,
-  [date_Of_share] DOUBLE,
+  [amount_Of_Contract] DOUBLE DEFAULT 0,
+  [date_Of_share] DOUBLE DEFAULT 0,
   [Sing] TEXT COLLATE NOCASE,
   [Remarks] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [Dateofmeeting] DATETIME
 );
 
@@ -3168,43 +3215,43 @@ CREATE TABLE [tbl_RegisterMBP_42] (
   [NameDirector] TEXT COLLATE NOCASE,
   [NatureConsern] TEXT COLLATE NOCASE,
   [Shareholding] TEXT COLLATE NOCASE,
-  [dateofInterst] INT,
+  [dateofInterst] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
   [Dateofmeeting] DATETIME
 );
 
 CREATE TABLE [tbl_SecuPaymDetail] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [Type] TEXT COLLATE NOCASE,
-  [SecurityNumber] DOUBLE,
-  [NominalValue] DOUBLE,
-  [TotNominalValue] DOUBLE,
+  [SecurityNumber] DOUBLE DEFAULT 0,
+  [NominalValue] DOUBLE DEFAULT 0,
+  [TotNominalValue] DOUBLE DEFAULT 0,
   [PaidUpvalue] TEXT COLLATE NOCASE,
   [TotpaidUpvalue] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [SNo] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [SNo] INT DEFAULT 0
 );
 
 CREATE TABLE [tbl_ShareDetailMGT] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Type] TEXT COLLATE NOCASE,
   [ClassName] TEXT COLLATE NOCASE,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_SubscrAddress] (
@@ -3225,28 +3272,28 @@ CREATE TABLE [Tbl_Subscriber] (
   [MName] TEXT COLLATE NOCASE,
   [SName] TEXT COLLATE NOCASE,
   [Gender] TEXT COLLATE NOCASE,
-  [DOB] DOUBLE,
+  [DOB] DOUBLE DEFAULT 0,
   [Nationlity] TEXT COLLATE NOCASE,
   [OcupationType] TEXT COLLATE NOCASE,
   [OcupationArea] TEXT COLLATE NOCASE,
   [Placebirth] TEXT COLLATE NOCASE,
   [Company_Profile] TEXT COLLATE NOCASE,
   [Qualification] TEXT COLLATE NOCASE,
-  [EquitySubShare] DOUBLE,
-  [EquityAmtShare] DOUBLE,
-  [PrefanceNumShare] DOUBLE,
-  [PrefanceAmtShare] DOUBLE,
+  [EquitySubShare] DOUBLE DEFAULT 0,
+  [EquityAmtShare] DOUBLE DEFAULT 0,
+  [PrefanceNumShare] DOUBLE DEFAULT 0,
+  [PrefanceAmtShare] DOUBLE DEFAULT 0,
   [Flagc4] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Tbl_SubscriberAddress] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AddressId] INT,
-  [SubscriberMasterId] INT
+  [AddressId] INT DEFAULT 0,
+  [SubscriberMasterId] INT DEFAULT 0
 );
 
 CREATE TABLE [Tbl_SubscroffAddress] (
@@ -3261,84 +3308,84 @@ CREATE TABLE [tblAddress] (
   [Line2] TEXT COLLATE NOCASE,
   [City] TEXT COLLATE NOCASE,
   [Pin] TEXT COLLATE NOCASE,
-  [StateId] INT,
-  [delFlag] INT,
+  [StateId] INT DEFAULT 0,
+  [delFlag] INT DEFAULT 0,
   [Fax] TEXT COLLATE NOCASE,
   [email] TEXT COLLATE NOCASE,
-  [CountryID] INT,
+  [CountryID] INT DEFAULT 0,
   [Phone] TEXT COLLATE NOCASE,
   [District] TEXT COLLATE NOCASE,
   [StateDetail] TEXT COLLATE NOCASE,
   [Mobile] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
   [PhoneCode] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [tblallparticulars] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompID] INT,
-  [FK_ParticularsID] INT,
-  [Fyear] INT,
-  [particularsid] INT,
+  [CompID] INT DEFAULT 0,
+  [FK_ParticularsID] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [particularsid] INT DEFAULT 0,
   [tag_section] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [tblApplicantMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Applicantmasterid] INT
+  [Applicantmasterid] INT DEFAULT 0
 );
 
 CREATE TABLE [tblApplicantTransaction] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Applicant] TEXT COLLATE NOCASE,
-  [ApplicantMasterId] INT,
+  [ApplicantMasterId] INT DEFAULT 0,
   [Applicantcode] TEXT COLLATE NOCASE,
   [Applicantname] TEXT COLLATE NOCASE,
   [Member] TEXT COLLATE NOCASE,
-  [code] INT
+  [code] INT DEFAULT 0
 );
 
 CREATE TABLE [tblAuditor_report] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Auditorquali] TEXT COLLATE NOCASE,
   [dirbordreport] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [audMasterId] INT,
-  [fyear] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [audMasterId] INT DEFAULT 0,
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tblAuditorSRN] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AuditorMasId] INT,
+  [AuditorMasId] INT DEFAULT 0,
   [SRN] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [Fyear] INT
+  [FlagN1] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tblCommpoundingOff] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [NameDir] TEXT COLLATE NOCASE,
   [NameofcountAuth] TEXT COLLATE NOCASE,
-  [OrderDate] INT,
+  [OrderDate] INT DEFAULT 0,
   [NameAct] TEXT COLLATE NOCASE,
   [Particularoffice] TEXT COLLATE NOCASE,
-  [AmountComm] DOUBLE,
+  [AmountComm] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYearId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYearId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblComp] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompID] INT
+  [CompID] INT DEFAULT 0
 );
 
 CREATE TABLE [tblcomp_opt] (
@@ -3347,8 +3394,8 @@ CREATE TABLE [tblcomp_opt] (
 
 CREATE TABLE [tblCompanyCorpOffAdd] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompanyMasterId] INT,
-  [AddressID] INT
+  [CompanyMasterId] INT DEFAULT 0,
+  [AddressID] INT DEFAULT 0
 );
 
 CREATE TABLE [tblCompanyMaster] (
@@ -3397,22 +3444,22 @@ CREATE TABLE [tblCompanyMaster] (
 
 CREATE TABLE [tblCompanyRegOffAdd] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompanyMasterId] INT,
-  [AddressID] INT
+  [CompanyMasterId] INT DEFAULT 0,
+  [AddressID] INT DEFAULT 0
 );
 
 CREATE TABLE [tblDetailsStock_Consump] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [StockName] TEXT COLLATE NOCASE,
   [Code] TEXT COLLATE NOCASE,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblForm1A] (
@@ -3425,23 +3472,23 @@ CREATE TABLE [tblForm1A] (
   [DataInput5] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [DelFlag] DOUBLE,
-  [FlagN4] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [DelFlag] DOUBLE DEFAULT 0,
+  [FlagN4] INT DEFAULT 0
 );
 
 CREATE TABLE [tblForm23] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AMOUNT] CURRENCY,
+  [AMOUNT] CURRENCY DEFAULT 0,
   [ELEMENTNAME] TEXT COLLATE NOCASE,
-  [fYEAR] INT,
+  [fYEAR] INT DEFAULT 0,
   [FORMNUMBER] TEXT COLLATE NOCASE,
   [dataInput1] TEXT COLLATE NOCASE,
   [flagC1] TEXT COLLATE NOCASE,
   [flagC2] TEXT COLLATE NOCASE,
-  [flagN1] DOUBLE,
-  [flagN2] DOUBLE,
+  [flagN1] DOUBLE DEFAULT 0,
+  [flagN2] DOUBLE DEFAULT 0,
   [dataInput2] TEXT COLLATE NOCASE,
   [dataInput3] TEXT COLLATE NOCASE,
   [dataInput4] TEXT COLLATE NOCASE,
@@ -3470,9 +3517,9 @@ CREATE TABLE [tblForm23] (
 
 CREATE TABLE [tblForm23ResoAgreement] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [AMOUNT] CURRENCY,
+  [AMOUNT] CURRENCY DEFAULT 0,
   [ELEMENTNAME] TEXT COLLATE NOCASE,
-  [fYEAR] INT,
+  [fYEAR] INT DEFAULT 0,
   [FORMNUMBER] TEXT COLLATE NOCASE,
   [dataInput1] TEXT COLLATE NOCASE,
   [dataInput2] TEXT COLLATE NOCASE,
@@ -3495,10 +3542,10 @@ CREATE TABLE [tblForm23ResoAgreement] (
   [type] TEXT COLLATE NOCASE,
   [flagC1] TEXT COLLATE NOCASE,
   [flagC2] TEXT COLLATE NOCASE,
-  [flagN1] DOUBLE,
-  [flagN2] DOUBLE,
+  [flagN1] DOUBLE DEFAULT 0,
+  [flagN2] DOUBLE DEFAULT 0,
   [DELETED] TEXT COLLATE NOCASE,
-  [Data_Form23_ID] INT
+  [Data_Form23_ID] INT DEFAULT 0
 );
 
 CREATE TABLE [tblGeneralInfo] (
@@ -3519,14 +3566,14 @@ CREATE TABLE [tblHoliday] (
   [ComName] TEXT COLLATE NOCASE,
   [CIN] TEXT COLLATE NOCASE,
   [Holiding] TEXT COLLATE NOCASE,
-  [Fyear] INT,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYId] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblMeeting] (
@@ -3535,45 +3582,45 @@ CREATE TABLE [tblMeeting] (
 
 CREATE TABLE [tblMemberAttend] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DateMemberMeeting] INT,
-  [TotNumEntiled] INT,
-  [NoMemberattend] INT,
-  [perShareheld] DOUBLE,
+  [DateMemberMeeting] INT DEFAULT 0,
+  [TotNumEntiled] INT DEFAULT 0,
+  [NoMemberattend] INT DEFAULT 0,
+  [perShareheld] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYearId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYearId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblMemberDetails] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CustId] INT
+  [CustId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblPenality] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [DirName] TEXT COLLATE NOCASE,
   [AuthName] TEXT COLLATE NOCASE,
-  [Dateorder] INT,
+  [Dateorder] INT DEFAULT 0,
   [NameofAct] TEXT COLLATE NOCASE,
   [DetailPanlity] TEXT COLLATE NOCASE,
   [DetailsofAppel] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblPGroupMaster] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [groupcode] TEXT COLLATE NOCASE,
-  [GroupId] INT
+  [GroupId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblPrincipleBusiness] (
@@ -3581,29 +3628,29 @@ CREATE TABLE [tblPrincipleBusiness] (
   [MainActivityCode] TEXT COLLATE NOCASE,
   [DescpritionCode] TEXT COLLATE NOCASE,
   [BusinessCode] TEXT COLLATE NOCASE,
-  [TotalTurnover] DOUBLE,
-  [Fyear] INT,
+  [TotalTurnover] DOUBLE DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
-  [FYearId] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FYearId] INT DEFAULT 0
 );
 
 CREATE TABLE [tblSigningDate] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DirectorMasterId] INT,
+  [DirectorMasterId] INT DEFAULT 0,
   [SigningDate] TEXT COLLATE NOCASE,
-  [Type] INT,
+  [Type] INT DEFAULT 0,
   [FlagN1] TEXT COLLATE NOCASE,
-  [Fyear] INT
+  [Fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [tblTransactionChild] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Transid] INT
+  [Transid] INT DEFAULT 0
 );
 
 CREATE TABLE [tblTransactionMaster] (
@@ -3611,7 +3658,7 @@ CREATE TABLE [tblTransactionMaster] (
   [Category] TEXT COLLATE NOCASE,
   [Dated] DATETIME,
   [Lastmodified] TEXT COLLATE NOCASE,
-  [Transid] INT,
+  [Transid] INT DEFAULT 0,
   [Trantype] TEXT COLLATE NOCASE
 );
 
@@ -3628,92 +3675,92 @@ CREATE TABLE [TemplateMas] (
   [FlagN1] TEXT COLLATE NOCASE,
   [FlagN2] TEXT COLLATE NOCASE,
   [FlagN3] TEXT COLLATE NOCASE,
-  [CompID] INT,
+  [CompID] INT DEFAULT 0,
   [CompanyMaster] TEXT COLLATE NOCASE,
-  [ResolutionID] INT,
+  [ResolutionID] INT DEFAULT 0,
   [TempName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [TemplateNode] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [TempMasterID] DOUBLE,
+  [TempMasterID] DOUBLE DEFAULT 0,
   [TagName] TEXT COLLATE NOCASE,
   [TagType] TEXT COLLATE NOCASE,
-  [ParentID] DOUBLE,
-  [OrderID] DOUBLE,
+  [ParentID] DOUBLE DEFAULT 0,
+  [OrderID] DOUBLE DEFAULT 0,
   [TagDesc] TEXT COLLATE NOCASE,
-  [DelFlag] DOUBLE,
+  [DelFlag] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [NodeText] TEXT COLLATE NOCASE,
-  [Parent_ID] INT,
+  [Parent_ID] INT DEFAULT 0,
   [Position] TEXT COLLATE NOCASE,
-  [TempNodeID] INT
+  [TempNodeID] INT DEFAULT 0
 );
 
 CREATE TABLE [TransofShare] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [TranscateId] DOUBLE,
-  [MemberId] DOUBLE,
+  [TranscateId] DOUBLE DEFAULT 0,
+  [MemberId] DOUBLE DEFAULT 0,
   [dateofTans] DATETIME,
   [modeTrans] TEXT COLLATE NOCASE,
-  [disnoTransfrm] DOUBLE,
-  [disnoTransTo] DOUBLE,
-  [TransShareheld] DOUBLE,
-  [Transofshrheld] DOUBLE,
-  [TranscrfiNo] DOUBLE,
-  [TrasNoshre] DOUBLE,
+  [disnoTransfrm] DOUBLE DEFAULT 0,
+  [disnoTransTo] DOUBLE DEFAULT 0,
+  [TransShareheld] DOUBLE DEFAULT 0,
+  [Transofshrheld] DOUBLE DEFAULT 0,
+  [TranscrfiNo] DOUBLE DEFAULT 0,
+  [TrasNoshre] DOUBLE DEFAULT 0,
   [Transdatechange] DATETIME,
   [chngModeHeld] TEXT COLLATE NOCASE,
-  [TrnsbalanceHeld] DOUBLE,
+  [TrnsbalanceHeld] DOUBLE DEFAULT 0,
   [Memtype] TEXT COLLATE NOCASE,
-  [TansfreeCate] DOUBLE,
-  [TansfreeMemName] DOUBLE,
+  [TansfreeCate] DOUBLE DEFAULT 0,
+  [TansfreeMemName] DOUBLE DEFAULT 0,
   [TansfreeMode] TEXT COLLATE NOCASE,
-  [TansfreeshrHeld] DOUBLE,
+  [TansfreeshrHeld] DOUBLE DEFAULT 0,
   [TansfreeDate] DATETIME,
-  [TansfreeNoshreprchage] DOUBLE,
-  [TansfreecerticateNo] DOUBLE,
-  [TansfreeNoshParchage] DOUBLE,
+  [TansfreeNoshreprchage] DOUBLE DEFAULT 0,
+  [TansfreecerticateNo] DOUBLE DEFAULT 0,
+  [TansfreeNoshParchage] DOUBLE DEFAULT 0,
   [Tansfreedatechange] DATETIME,
-  [TansfreeModeshreHeld] DOUBLE,
-  [TansfreebalcesherHeld] DOUBLE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [allotmentId] DOUBLE,
-  [LadgerfolioId] DOUBLE,
-  [ApplicationMasterId] DOUBLE,
-  [ApplicationMasterIdTo] DOUBLE
+  [TansfreeModeshreHeld] DOUBLE DEFAULT 0,
+  [TansfreebalcesherHeld] DOUBLE DEFAULT 0,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [allotmentId] DOUBLE DEFAULT 0,
+  [LadgerfolioId] DOUBLE DEFAULT 0,
+  [ApplicationMasterId] DOUBLE DEFAULT 0,
+  [ApplicationMasterIdTo] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Trns_AdditionalDetails] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [catId] INT,
-  [MemberId] INT,
+  [catId] INT DEFAULT 0,
+  [MemberId] INT DEFAULT 0,
   [Namegard] TEXT COLLATE NOCASE,
-  [dobminor] INT,
-  [datebcom] INT,
-  [datecess] INT,
-  [datedecsec] INT,
+  [dobminor] INT DEFAULT 0,
+  [datebcom] INT DEFAULT 0,
+  [datecess] INT DEFAULT 0,
+  [datedecsec] INT DEFAULT 0,
   [Nameowner] TEXT COLLATE NOCASE,
   [Addressowner] TEXT COLLATE NOCASE,
-  [Noshrake] INT,
+  [Noshrake] INT DEFAULT 0,
   [Recordline] TEXT COLLATE NOCASE,
   [consid] TEXT COLLATE NOCASE,
-  [dateofissu] INT,
+  [dateofissu] INT DEFAULT 0,
   [lock] TEXT COLLATE NOCASE,
   [remark] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0
 );
 
 CREATE TABLE [Ulogin] (
@@ -3722,9 +3769,9 @@ CREATE TABLE [Ulogin] (
   [Pwd] TEXT COLLATE NOCASE,
   [PwdHelp] TEXT COLLATE NOCASE,
   [email] TEXT COLLATE NOCASE,
-  [creationDate] INT,
-  [DelFlag] INT,
-  [UserType] INT,
+  [creationDate] INT DEFAULT 0,
+  [DelFlag] INT DEFAULT 0,
+  [UserType] INT DEFAULT 0,
   [Admin_Pwd] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
@@ -3740,33 +3787,33 @@ CREATE TABLE [Uninstall_time] (
 
 CREATE TABLE [UnitOfMeasureTable] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [REV_NO] INT,
-  [TOKEN_NO] INT,
+  [REV_NO] INT DEFAULT 0,
+  [TOKEN_NO] INT DEFAULT 0,
   [UNIT_CODE] TEXT COLLATE NOCASE,
   [UNIT_NAME] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [UOM] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [REV_NO] INT,
-  [TOKEN_NO] INT,
+  [REV_NO] INT DEFAULT 0,
+  [TOKEN_NO] INT DEFAULT 0,
   [UOM_CODE] TEXT COLLATE NOCASE,
   [UOM_NAME] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Value_Addition_Master] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CurrYear] DOUBLE,
-  [PreYear_1] DOUBLE,
-  [PreYear_2] DOUBLE,
-  [Fyear] DOUBLE,
+  [CurrYear] DOUBLE DEFAULT 0,
+  [PreYear_1] DOUBLE DEFAULT 0,
+  [PreYear_2] DOUBLE DEFAULT 0,
+  [Fyear] DOUBLE DEFAULT 0,
   [LabelName] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [Financial_Year_Id] INT
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [Financial_Year_Id] INT DEFAULT 0
 );
 
 CREATE TABLE [W23AC_Class3_2] (
@@ -3776,34 +3823,34 @@ CREATE TABLE [W23AC_Class3_2] (
 CREATE TABLE [W23AC_Form2] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [LabelName] TEXT COLLATE NOCASE,
-  [WhetherTrueFalse] INT,
+  [WhetherTrueFalse] INT DEFAULT 0,
   [DetailInfo] MEMO COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [TagID] INT,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [TagID] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [ID_Tab2] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [W23AC_Form3] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [fyear] INT,
+  [fyear] INT DEFAULT 0,
   [Frm_Type] TEXT COLLATE NOCASE,
   [DataInput] TEXT COLLATE NOCASE,
   [Flagc4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE,
-  [FlagN4] DOUBLE,
-  [FlagN5] DOUBLE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
+  [FlagN4] DOUBLE DEFAULT 0,
+  [FlagN5] DOUBLE DEFAULT 0,
   [ID_Tab8] TEXT COLLATE NOCASE
 );
 
@@ -3813,19 +3860,19 @@ CREATE TABLE [W23AC_FormGNL3] (
   [DataInput1] TEXT COLLATE NOCASE,
   [DataInput2] TEXT COLLATE NOCASE,
   [DataInput3] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [Delflag] INT,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [Delflag] INT DEFAULT 0,
   [DataInput4] TEXT COLLATE NOCASE,
   [ID_Tab2] TEXT COLLATE NOCASE,
-  [fyear] INT
+  [fyear] INT DEFAULT 0
 );
 
 CREATE TABLE [W23AC_FormGNL3KMP] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Amount] DOUBLE,
+  [Amount] DOUBLE DEFAULT 0,
   [ElementName] TEXT COLLATE NOCASE,
-  [FYear] INT,
+  [FYear] INT DEFAULT 0,
   [FrmType] TEXT COLLATE NOCASE,
   [Consent_AcceptanceWithdrawl] TEXT COLLATE NOCASE,
   [FNameOrHName] TEXT COLLATE NOCASE,
@@ -3844,15 +3891,15 @@ CREATE TABLE [W23AC_FormGNL3KMP] (
   [Type] TEXT COLLATE NOCASE,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] DOUBLE,
-  [FlagN2] DOUBLE,
-  [FlagN3] DOUBLE
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [welcomeletters] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Applicantmasterid] INT,
-  [CustId] INT
+  [Applicantmasterid] INT DEFAULT 0,
+  [CustId] INT DEFAULT 0
 );
 
 CREATE TABLE [word_doc] (
@@ -3861,13 +3908,13 @@ CREATE TABLE [word_doc] (
   [DocName] TEXT COLLATE NOCASE,
   [Document] BLOB,
   [Extention] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [FlagN3] INT,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FYear] INT
+  [FYear] INT DEFAULT 0
 );
 
 CREATE TABLE [YearMaster] (

@@ -2,17 +2,21 @@
 -- database file from this script the first time the program opens a missing Organisation.mdb.
 -- Tables and columns: what the entity classes (W23ACEntity: table name, GetObjName, OleDbType)
 -- and the SQL of the data-access code read and write. Dates are stored as text
--- 'yyyy-MM-dd HH:mm:ss'; Yes/No as -1/0; text compares without regard to case, as in Access.
+-- 'yyyy-MM-dd HH:mm:ss'; Yes/No as -1/0; text compares without regard to case and numbers start
+-- at 0, as in a table made in Access.
 -- The tables the code reaches under the Organisation database name (DatabaseSetup.DBOrganisation).
 
 CREATE TABLE [Application] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ApplicationName] TEXT COLLATE NOCASE,
-  [Code] INT
+  [Code] INT DEFAULT 0
 );
 
 CREATE TABLE [AsseesseeLogin] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [AssesseeID] INT DEFAULT 0,
+  [LoginID] INT DEFAULT 0,
+  [DisplayName] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [ClassCategories] (
@@ -27,7 +31,7 @@ CREATE TABLE [CLASSTABLE] (
 
 CREATE TABLE [Code_Detail_Tbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CodeId] INT,
+  [CodeId] INT DEFAULT 0,
   [MasterCode] TEXT COLLATE NOCASE,
   [MasterTable] TEXT COLLATE NOCASE,
   [NewColumnName] TEXT COLLATE NOCASE
@@ -38,7 +42,7 @@ CREATE TABLE [Code_Tbl] (
   [ColumnName] TEXT COLLATE NOCASE,
   [FieldLength] TEXT COLLATE NOCASE,
   [MasterName] TEXT COLLATE NOCASE,
-  [Status] INT
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [ComapnyDataTable] (
@@ -48,22 +52,25 @@ CREATE TABLE [ComapnyDataTable] (
 );
 
 CREATE TABLE [Company] (
-  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Status] INT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyName] TEXT COLLATE NOCASE,
+  [DisplayName] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [DesignationMas] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [D] TEXT COLLATE NOCASE,
   [Designation] TEXT COLLATE NOCASE,
-  [IsActive] TEXT COLLATE NOCASE
+  [IsActive] TEXT COLLATE NOCASE,
+  [D] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Errormessage_Tbl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [Application] TEXT COLLATE NOCASE,
-  [Code] INT,
-  [ErrorID] INT,
+  [Code] INT DEFAULT 0,
+  [ErrorID] INT DEFAULT 0,
   [ErrorId_Type] TEXT COLLATE NOCASE,
   [ErrorMessage] TEXT COLLATE NOCASE,
   [Errortype] TEXT COLLATE NOCASE,
@@ -72,43 +79,48 @@ CREATE TABLE [Errormessage_Tbl] (
 
 CREATE TABLE [ErrorType] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Code] INT,
+  [Code] INT DEFAULT 0,
   [Description] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Login] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [LoginName] TEXT COLLATE NOCASE,
+  [LoginPassword] TEXT COLLATE NOCASE,
+  [DateCreated] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [LoginPWSetting] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [PWSetting] INT,
-  [PWStrength] INT,
+  [PWSetting] INT DEFAULT 0,
+  [PWStrength] INT DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
-  [FlagN1] INT,
-  [FlagN2] INT,
-  [DelFlag] INT
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [DelFlag] INT DEFAULT 0
 );
 
 CREATE TABLE [ProductGroupMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [productCode] TEXT COLLATE NOCASE,
   [ProductName] TEXT COLLATE NOCASE,
-  [productCode] TEXT COLLATE NOCASE
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [UnitOfMeasureTable] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [REV_NO] INT,
-  [TOKEN_NO] INT,
+  [REV_NO] INT DEFAULT 0,
+  [TOKEN_NO] INT DEFAULT 0,
   [UNIT_CODE] TEXT COLLATE NOCASE,
   [UNIT_NAME] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [UOM] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [REV_NO] INT,
-  [TOKEN_NO] INT,
+  [REV_NO] INT DEFAULT 0,
+  [TOKEN_NO] INT DEFAULT 0,
   [UOM_CODE] TEXT COLLATE NOCASE,
   [UOM_NAME] TEXT COLLATE NOCASE
 );

@@ -66,12 +66,43 @@ Namespace GenericDataGridView
             End Property
         End Class
 
-        ''' <summary>A cell holding a date, shown in short date format.</summary>
+        ''' <summary>
+        ''' A cell holding a date, shown in short date format. It derives from DataGridViewCell
+        ''' itself: Mono's text box cell puts its own text box in as editor during
+        ''' InitializeEditingControl, which would replace the date picker.
+        ''' </summary>
         Public Class CalendarCell
-            Inherits DataGridViewTextBoxCell
+            Inherits DataGridViewCell
 
             Public Sub New()
                 Me.Style.Format = "d"
+                Me.ValueType = GetType(Date)
+            End Sub
+
+            ''' <summary>Copies the cell as a CalendarCell.</summary>
+            Public Overrides Function Clone() As Object
+                Dim copy As Object = MyBase.Clone()
+                If TypeOf copy Is CalendarCell Then Return copy
+                Dim c As New CalendarCell()
+                c.Style = Me.Style.Clone()
+                c.Tag = Me.Tag
+                c.ToolTipText = Me.ToolTipText
+                c.ContextMenuStrip = Me.ContextMenuStrip
+                Return c
+            End Function
+
+            Public Overrides ReadOnly Property FormattedValueType() As Type
+                Get
+                    Return GetType(String)
+                End Get
+            End Property
+
+            Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
+                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
+                If (paintParts And DataGridViewPaintParts.ContentForeground) = 0 OrElse Me.IsInEditMode OrElse formattedValue Is Nothing Then Exit Sub
+                Dim selected As Boolean = (cellState And DataGridViewElementStates.Selected) <> 0
+                Dim r As New Rectangle(cellBounds.X + 2, cellBounds.Y, Math.Max(0, cellBounds.Width - 4), Math.Max(0, cellBounds.Height - 1))
+                TextRenderer.DrawText(graphics, formattedValue.ToString(), cellStyle.Font, r, If(selected, cellStyle.SelectionForeColor, cellStyle.ForeColor), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
             End Sub
 
             ''' <summary>The date the cell's value stands for: a Date, or text that reads as one; Nothing when it holds none.</summary>
@@ -94,12 +125,6 @@ Namespace GenericDataGridView
             Public Overrides ReadOnly Property EditType() As Type
                 Get
                     Return GetType(CalendarEditingControl)
-                End Get
-            End Property
-
-            Public Overrides ReadOnly Property ValueType() As Type
-                Get
-                    Return GetType(Date)
                 End Get
             End Property
 
