@@ -3,6 +3,8 @@ Imports System.Data.OleDb
 ' and column names, the outcome texts written into BrasatiaException.Message, and the fixed
 ' query texts that the callers complete with an id or a year.
 
+Namespace DalcNames
+
 Friend Module DalcConstants
     ' Outcome texts
     Public Const Success As String = "Success"
@@ -317,6 +319,8 @@ Namespace W23ACIC
         Public Const dbProvider As String = "Admin"
         Public Const Password As String = ""
     End Class
+
+
 End Namespace
 
 Namespace repository
@@ -427,13 +431,23 @@ Friend NotInheritable Class AdminCCPromoterHoldingInd
     End Class
 End Class
 
-Friend NotInheritable Class Constants
+
+
+' Constants in the DALC files stands for ConstantValues (a project-level alias).
+
+Friend NotInheritable Class ConstantValues
     Public Const LNG_ZERO As Long = 0
     Public Const f_Zero As Double = 0
     Public Const BOL_TRUE As Boolean = True
     Public Const DBEXT As String = ".mdb"
     Public Const DSN As String = "Admin"
 End Class
+
+End Namespace
+
+' These two must stand in W23ACDALC itself, where they are found before the imported
+' System.Data.DbType and W23ACEntity.Form1A_Promoter.
+
 
 Friend Module DalcConstants2
     ' User name handed to ConClass.CreateAccessConnection by ComDetailMaster

@@ -68,6 +68,10 @@ Public Class bll_UtilFunction : Implements IDisposable
         ' Offers Retry and Cancel, so callers loop again only on Retry.
         Return MessageBox.Show(ex.Message.ToString(), ErrorCaption, MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
     End Function
+
+    Public Function ShowMessageError(ByVal ex As Exception) As DialogResult
+        Return ShowMessageError(ex, "")
+    End Function
 #Region " IDisposable Support "
     Private _alreadyDisposed As Boolean = False
 

@@ -2,6 +2,9 @@ Imports System.Data.OleDb
 ' Names, types and defaults that the entity classes refer to and no file held: column names
 ' (the member's own name), table names, column types and the blank start values.
 
+' Constants in the entity files stands for ColumnNames (a project-level alias).
+Namespace EntityNames
+
 Friend NotInheritable Class Enum_Name
     Public Const AddressId As String = "AddressId"
     Public Const BigNoofShare As String = "BigNoofShare"
@@ -302,7 +305,7 @@ Friend NotInheritable Class OrdinalCol
     Public Const IsDeleted As String = "IsDeleted"
 End Class
 
-Friend NotInheritable Class Constants
+Friend NotInheritable Class ColumnNames
     Public Const CurrYear As String = "CurrYear"
     Public Const CurrYearVal As String = "CurrYearVal"
     Public Const Delflag As String = "Delflag"
@@ -747,3 +750,5 @@ Friend Module EntityConstants
     Public Const cdbc_flagN2 As String = "flagN2"
     Public Const cdbc_type As String = "type"
 End Module
+
+End Namespace

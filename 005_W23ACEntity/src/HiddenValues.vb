@@ -1,7 +1,7 @@
 ' Plain stand-in for the hidden-value calls A.g.ab, A.g.cj, A.h.ad and A.h.bj that the entity
 ' classes make. The values they hand out are hidden and nothing here holds them: each member only
 ' returns the empty value of its type (0 / 0.0 / "").
-Namespace A
+Namespace EntityNames.A
 
     Friend NotInheritable Class g
         Friend Shared Function ab(ByVal n As Integer) As Integer
@@ -22,6 +22,9 @@ Namespace A
     End Class
 
 End Namespace
+
+Namespace EntityNames
+
 
 ' lSCRIPTS and ConstantStore hand out hidden values too: plain stand-ins, empty values only.
 Friend NotInheritable Class lSCRIPTS
@@ -171,3 +174,4 @@ Friend NotInheritable Class ConstantStore
         End Function
     End Class
 End Class
+End Namespace

@@ -1245,7 +1245,7 @@ Partial Class FormADT_1
         Me.bgwWorker = New System.ComponentModel.BackgroundWorker()
         Me.txtUnitsInvolved = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtUnitsInvolved)
-        Me.dgvCustomers = New System.Windows.Forms.DataGridView()
+        Me.dgvCustomers = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.dgvCustomers)
         Me.GradientPanel2 = New UIComponents.GradientPanel()
         Me.btn_GeneratePDF = New System.Windows.Forms.Button()
@@ -1407,5 +1407,5 @@ Partial Class FormADT_1
     Friend WithEvents Toolstripbtn_Version As System.Windows.Forms.Button
     Friend WithEvents bgwWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents txtUnitsInvolved As WebControl.WebTextBox
-    Friend WithEvents dgvCustomers As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvCustomers As GenericDataGridView.GenericDataGridView
 End Class

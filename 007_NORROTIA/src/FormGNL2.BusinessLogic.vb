@@ -28,7 +28,7 @@ Partial Public Class frm_FormGNL2
     Private fromYear As Integer
     Private toyear As Integer
 
-    Private Sub CreateXml(sender As Object, e As EventArgs) Handles btn_xbrl.Click
+    Private Sub CreateXml(sender As Object, e As EventArgs) Handles btn_xbrl.Click, __n58f7b0780592032e4d8602a3.Click
         ' A toyear of 2015 or lower stops here with a message, and no wait window or generator is
         ' created.
         If toyear > 2015 Then
@@ -179,7 +179,7 @@ Partial Public Class frm_FormGNL2
     ''' The same handler runs for every option box, so the field states are always recomputed from
     ''' scratch rather than toggled.
     ''' </summary>
-    Private Sub Validate_date(ByVal sender As Object, ByVal e As EventArgs) Handles chk_option1.CheckedChanged, chk_option2.CheckedChanged, chk_option3.CheckedChanged, chk_option4.CheckedChanged, chk_option5.CheckedChanged, chk_option6.CheckedChanged, chk_option7.CheckedChanged, chk_option8.CheckedChanged, chk_option9.CheckedChanged, chk_option10.CheckedChanged, chk_option11.CheckedChanged, rbt_other.CheckedChanged, chk_option12.CheckedChanged, chk_option13.CheckedChanged, chk_option14.CheckedChanged, chk_option15.CheckedChanged, rbt_lumpsum.CheckedChanged
+    Private Sub Validate_date(ByVal sender As Object, ByVal e As EventArgs) Handles chk_option1.CheckedChanged, chk_option2.CheckedChanged, chk_option3.CheckedChanged, chk_option4.CheckedChanged, chk_option5.CheckedChanged, chk_option6.CheckedChanged, chk_option7.CheckedChanged, chk_option8.CheckedChanged, chk_option9.CheckedChanged, chk_option10.CheckedChanged, chk_option11.CheckedChanged, rbt_other.CheckedChanged, chk_option12.CheckedChanged, chk_option13.CheckedChanged, chk_option14.CheckedChanged, chk_option15.CheckedChanged, rbt_lumpsum.CheckedChanged, __n9652595f37edd08c51dfa265.CheckedChanged, __nffe679bb831c95b67dc17819.CheckedChanged, __n36a9e7f1c95b82ffb99743e0.CheckedChanged, __na12871fee210fb8619291eae.CheckedChanged, __n50cff72c8e550546d661ec23.CheckedChanged, __nd4ea3fc5537ce615543ea44f.CheckedChanged, __nb7586d310e5efb1b7d10a917.CheckedChanged, __n7c2f2290b282a9630f38a244.CheckedChanged, __nf94d7226f46fe9ddfec9f135.CheckedChanged, __n70e34c863b2cd26829ca7eaf.CheckedChanged, __n7a53cc5deb60512f3dacacc7.CheckedChanged, __nf9535535516e208e35e9c0e7.CheckedChanged, __n9d1e0e2d9459d06523ad13e2.CheckedChanged, __n4d7b3ef7300acf70c892d832.CheckedChanged, __ndc0e9c3658a1a3ed1ec94274.CheckedChanged, __nc555eab45d08845ae9f10d45.CheckedChanged, __n4a64a107f0cb32536e5bce6c.CheckedChanged
         Dim frm As DateTime
         Dim to_ As DateTime
         If (rbt_other.Checked) Then
@@ -226,7 +226,7 @@ Partial Public Class frm_FormGNL2
         End If
     End Sub
 
-    Private Sub sync_ReadOnly(ByVal sender As Object, ByVal e As EventArgs) Handles txt_hire_date.TextChanged
+    Private Sub sync_ReadOnly(ByVal sender As Object, ByVal e As EventArgs) Handles txt_hire_date.TextChanged, __n76041893ded822cad95e7825.TextChanged
         ' In lump-sum mode hireDate is driven by Validate_date instead, so edits to the hire date
         ' are ignored there.
         If Not rbt_lumpsum.Checked Then
@@ -240,7 +240,7 @@ Partial Public Class frm_FormGNL2
             End If
         End If
     End Sub
-    Private Sub Signature_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_signature.TextChanged
+    Private Sub Signature_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_signature.TextChanged, __nd26b715881de3752c4e857a1.TextChanged
 
         txt_signature.Text = txt_signature.Text.ToUpper
 
@@ -249,7 +249,7 @@ Partial Public Class frm_FormGNL2
     ''' The cancellation flag is checked only once, before dispatching, so a cancel requested later
     ''' does not stop jobSelectSub.
     ''' </summary>
-    Private Sub bgr_Costruisci_DoWork(sender As Object, e As DoWorkEventArgs) Handles bgr_Costruisci.DoWork
+    Private Sub bgr_Costruisci_DoWork(sender As Object, e As DoWorkEventArgs) Handles bgr_Costruisci.DoWork, __n0ce3940bebf2b22a5d2108ec.DoWork
         If Not bgr_Costruisci.CancellationPending Then
             ' Se c'è una richiesta di terminare il processo lo fa prima dell'istruzione successiva:
             If Me.InvokeRequired Then
@@ -264,11 +264,11 @@ Partial Public Class frm_FormGNL2
         End If
     End Sub
 
-    Private Sub pnl_main_Paint(sender As Object, e As PaintEventArgs) Handles pnl_main.Paint
+    Private Sub pnl_main_Paint(sender As Object, e As PaintEventArgs) Handles pnl_main.Paint, __n4bf5122f344554c53bde2ebb.Paint
 
     End Sub
 
-    Private Sub LoadVal(sender As Object, e As EventArgs) Handles btn_Flow.Click
+    Private Sub LoadVal(sender As Object, e As EventArgs) Handles btn_Flow.Click, __nb4cc09a903fa62a167ff8ad0.Click
         Try
             frm = New frm_wait
             frm.Show()

@@ -110,7 +110,7 @@ Partial Class FrmNonIndividual
     Friend WithEvents cmdSave As System.Windows.Forms.Button
     Friend WithEvents cmbDematid As WebControl.WebCombo
     Friend WithEvents cmdUpdateAuth As System.Windows.Forms.Button
-    Friend WithEvents ListView_Sub As System.Windows.Forms.Button
+    Friend WithEvents ListView_Sub As System.Windows.Forms.ListView
     Friend WithEvents cmbPSC_Country As WebControl.WebCombo
     Friend WithEvents btnDeleteSubscr As System.Windows.Forms.Button
     Friend WithEvents btnGetCINDetails As System.Windows.Forms.Button
@@ -685,7 +685,7 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.cmbDematid)
         Me.cmdUpdateAuth = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.cmdUpdateAuth)
-        Me.ListView_Sub = New System.Windows.Forms.Button()
+        Me.ListView_Sub = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.ListView_Sub)
         Me.cmbPSC_Country = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbPSC_Country)

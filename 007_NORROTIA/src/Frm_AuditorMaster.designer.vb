@@ -1499,7 +1499,7 @@ Partial Class Frm_AuditorMaster
         Me.Grp_Tele.ResumeLayout(False)
         Me.Grp_Tele.PerformLayout()
         Me.cms_Search.ResumeLayout(False)
-        Me.lstvauditorlist = New WebControl.WebTextBox()
+        Me.lstvauditorlist = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lstvauditorlist)
         Me.btnclosebrnch = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnclosebrnch)
@@ -1680,7 +1680,7 @@ Partial Class Frm_AuditorMaster
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents lstvauditorlist As WebControl.WebTextBox
+    Friend WithEvents lstvauditorlist As System.Windows.Forms.ListView
     Friend WithEvents btnclosebrnch As System.Windows.Forms.Button
     Friend WithEvents btntickauditc As System.Windows.Forms.Panel
     Friend WithEvents cbocountry2 As WebControl.WebTextBox

@@ -2047,7 +2047,7 @@ Partial Class Frm_DirectorMas
         Me.Controls.Add(Me.btn_SaveDir)
         Me.upddirbtn = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.upddirbtn)
-        Me.lvwDetails = New System.Windows.Forms.Button()
+        Me.lvwDetails = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lvwDetails)
         Me.Btn_Finish = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Btn_Finish)
@@ -2413,7 +2413,7 @@ Partial Class Frm_DirectorMas
 
     Friend WithEvents btn_SaveDir As System.Windows.Forms.Button
     Friend WithEvents upddirbtn As System.Windows.Forms.Button
-    Friend WithEvents lvwDetails As System.Windows.Forms.Button
+    Friend WithEvents lvwDetails As System.Windows.Forms.ListView
     Friend WithEvents Btn_Finish As System.Windows.Forms.Button
     Friend WithEvents Btn_Update As System.Windows.Forms.Button
     Friend WithEvents _BGW As System.ComponentModel.BackgroundWorker

@@ -93,7 +93,7 @@ Partial Public Class Frm_Share_Capital
     ''' boxes of this set, __nbc5959f43bc6e47175374b67, __n65d0cdc55364cc2d9439ebcf and
     ''' __n0c5490ca2f6d61c2d410e790, are not handled by any method here.
     ''' </summary>
-    Private Sub fvg(ByVal e As Object, ByVal i As System.EventArgs) Handles __ncc3b39181a7b3677e834cc35.TextChanged
+    Private Sub fvg(ByVal e As Object, ByVal i As System.EventArgs) Handles __ncc3b39181a7b3677e834cc35.TextChanged, __nbc5959f43bc6e47175374b67.TextChanged
         ' Deduction total for the second set. It is recomputed from all four boxes.
         Me.__nca48add3f02da5be26aadd79.Text = Val(Me.__ncc3b39181a7b3677e834cc35.Text) + Val(Me.__nbc5959f43bc6e47175374b67.Text) + Val(Me.__n65d0cdc55364cc2d9439ebcf.Text) + Val(Me.__n0c5490ca2f6d61c2d410e790.Text)
         ' Net for the second set. This handler leaves the share-class total unchanged because no
@@ -106,7 +106,7 @@ Partial Public Class Frm_Share_Capital
     ''' Third share-class box of the second set, __n86cf384458ee22739ac999ee. Its body is the same
     ''' as fve and fvf.
     ''' </summary>
-    Private Sub fvh(ByVal e As Object, ByVal i As System.EventArgs) Handles __n86cf384458ee22739ac999ee.TextChanged
+    Private Sub fvh(ByVal e As Object, ByVal i As System.EventArgs) Handles __n86cf384458ee22739ac999ee.TextChanged, __nd10c8375d0a88efd1bb0fa1a.TextChanged, __ncde0a477c1bd5d1169068fae.TextChanged, __n92eba72bd612cf1d4846597b.TextChanged, __n6cd1a1a840a03e7e590161f9.TextChanged
         Me.__n67399f7b7b578ddfb367d6e7.Text = Val(Me.__n2e02f7288d8ba05c1d03e7f5.Text) + Val(Me.__nf700d2c90e33a34b079f7004.Text) + Val(Me.__n86cf384458ee22739ac999ee.Text) + Val(Me.__nd10c8375d0a88efd1bb0fa1a.Text) + Val(Me.__ncde0a477c1bd5d1169068fae.Text) + Val(Me.__n92eba72bd612cf1d4846597b.Text) + Val(Me.__n0dcf836e8c7001d0faf4a4b2.Text) + Val(Me.__n7306c1520838bd3b312946c6.Text) + Val(Me.__nf67213595624d183689a4109.Text) + Val(Me.__n6cd1a1a840a03e7e590161f9.Text)
         ' Net is recomputed whole from every box of the second set, so its result does not depend
         ' on which handler ran last.

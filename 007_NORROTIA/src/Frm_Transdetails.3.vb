@@ -440,7 +440,7 @@ Partial Public Class Frm_Transdetails
     ''' Runs on value changes. While cb_nullds is checked, cb_nullde takes the same value and is
     ''' unchecked, so only one of the pair stays checked.
     ''' </summary>
-    Private Sub cb_nullds_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_nullds.CheckedChanged
+    Private Sub cb_nullds_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb_nullds.ValueChanged
         If cb_nullds.Checked = True Then
             cb_nullde.Value = cb_nullds.Value
             cb_nullde.Checked = False

@@ -1179,21 +1179,21 @@ Partial Class Frm_Transdetails
         Me.groupbxCshflw.ResumeLayout(False)
         Me.groupbxCshflw.PerformLayout()
         Me.bgwRefresh = New System.ComponentModel.BackgroundWorker()
-        Me.cb_dispitem = New System.Windows.Forms.CheckBox()
+        Me.cb_dispitem = New WebControl.WebCombo()
         Me.Controls.Add(Me.cb_dispitem)
-        Me.cb_disprow = New System.Windows.Forms.CheckBox()
+        Me.cb_disprow = New WebControl.WebCombo()
         Me.Controls.Add(Me.cb_disprow)
-        Me.cb_dispval = New System.Windows.Forms.CheckBox()
+        Me.cb_dispval = New WebControl.WebCombo()
         Me.Controls.Add(Me.cb_dispval)
-        Me.cb_dispgroup = New System.Windows.Forms.CheckBox()
+        Me.cb_dispgroup = New WebControl.WebCombo()
         Me.Controls.Add(Me.cb_dispgroup)
-        Me.cb_disprefno = New System.Windows.Forms.CheckBox()
+        Me.cb_disprefno = New WebControl.WebCombo()
         Me.Controls.Add(Me.cb_disprefno)
         Me.rd_value = New WebControl.WebTextBox()
         Me.Controls.Add(Me.rd_value)
         Me.rd_enddate = New WebControl.WebTextBox()
         Me.Controls.Add(Me.rd_enddate)
-        Me.cb_nullds = New System.Windows.Forms.CheckBox()
+        Me.cb_nullds = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.cb_nullds)
         Me.im_upd = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.im_upd)
@@ -1442,14 +1442,14 @@ Partial Class Frm_Transdetails
     End Sub
 
     Friend WithEvents bgwRefresh As System.ComponentModel.BackgroundWorker
-    Friend WithEvents cb_dispitem As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_disprow As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dispval As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_dispgroup As System.Windows.Forms.CheckBox
-    Friend WithEvents cb_disprefno As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_dispitem As WebControl.WebCombo
+    Friend WithEvents cb_disprow As WebControl.WebCombo
+    Friend WithEvents cb_dispval As WebControl.WebCombo
+    Friend WithEvents cb_dispgroup As WebControl.WebCombo
+    Friend WithEvents cb_disprefno As WebControl.WebCombo
     Friend WithEvents rd_value As WebControl.WebTextBox
     Friend WithEvents rd_enddate As WebControl.WebTextBox
-    Friend WithEvents cb_nullds As System.Windows.Forms.CheckBox
+    Friend WithEvents cb_nullds As System.Windows.Forms.DateTimePicker
     Friend WithEvents im_upd As System.Windows.Forms.Button
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btnSaveContinue As System.Windows.Forms.Button

@@ -497,7 +497,7 @@ Partial Class Frm_Word
         Me.Controls.Add(Me.BtnSaveByword)
         Me.btnUpdateFromWord = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnUpdateFromWord)
-        Me.UltraTreeWhere = New System.Windows.Forms.TextBox()
+        Me.UltraTreeWhere = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.UltraTreeWhere)
         Me.butClose = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.butClose)
@@ -540,7 +540,7 @@ Partial Class Frm_Word
 
     Friend WithEvents BtnSaveByword As System.Windows.Forms.Button
     Friend WithEvents btnUpdateFromWord As System.Windows.Forms.Button
-    Friend WithEvents UltraTreeWhere As System.Windows.Forms.TextBox
+    Friend WithEvents UltraTreeWhere As AdvancedDataGridView.TreeGridView
     Friend WithEvents butClose As System.Windows.Forms.Button
     Friend WithEvents bgwClose As System.ComponentModel.BackgroundWorker
     Friend WithEvents bgwSend As System.ComponentModel.BackgroundWorker

@@ -1656,7 +1656,7 @@ Partial Class formAOC4
         Me.Controls.Add(Me.btnSave)
         Me.btn_cancel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_cancel)
-        Me.exlOpr = New WebControl.WebTextBox()
+        Me.exlOpr = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.exlOpr)
         Me.TextBox274 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox274)
@@ -1675,7 +1675,7 @@ Partial Class formAOC4
         Me.Controls.Add(Me.btnDelete)
         Me.btnDelete2 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnDelete2)
-        Me.oSpreadsheet = New WebControl.WebTextBox()
+        Me.oSpreadsheet = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.oSpreadsheet)
         Me.txtDecimal = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtDecimal)
@@ -2084,7 +2084,7 @@ Partial Class formAOC4
     Friend WithEvents btnColumns As System.Windows.Forms.Button
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents btn_cancel As System.Windows.Forms.Button
-    Friend WithEvents exlOpr As WebControl.WebTextBox
+    Friend WithEvents exlOpr As AxOWC11.AxSpreadsheet
     Friend WithEvents TextBox274 As WebControl.WebTextBox
     Friend WithEvents TextBox275 As WebControl.WebTextBox
     Friend WithEvents Button15 As System.Windows.Forms.Button
@@ -2094,7 +2094,7 @@ Partial Class formAOC4
     Friend WithEvents btnDelRec As System.Windows.Forms.Button
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents btnDelete2 As System.Windows.Forms.Button
-    Friend WithEvents oSpreadsheet As WebControl.WebTextBox
+    Friend WithEvents oSpreadsheet As AxOWC11.AxSpreadsheet
     Friend WithEvents txtDecimal As WebControl.WebTextBox
     Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As WebControl.WebTextBox
     Friend WithEvents __n690ba5b8a42559f61d848e99 As System.Windows.Forms.Button

@@ -33,7 +33,7 @@ Partial Public Class frm_FinancialTagging
     ''' lines. Every entry is queued on the same dtoFintag, and a single Insert at the end writes
     ''' them all, so any exit before the Insert stores nothing.
     ''' </summary>
-    Private Sub tagCompanyValues2(ByVal e As TreeGridNode, ByVal i As Double, ByVal o As Double) Handles tagNodeSource.ClickEvent
+    Private Sub tagCompanyValues2(ByVal e As TreeGridNode, ByVal i As Double, ByVal o As Double)
         ' dtoFintag collects every entry that AddfinTag queues across both blocks; nothing is
         ' written to the database until Insert runs at the end of the handler.
         Dim dtoFintag As New W23ACBLL.FinancialTag_BLL

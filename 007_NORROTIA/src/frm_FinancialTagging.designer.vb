@@ -639,13 +639,13 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.btn_SectorVedio)
         Me.btn_Finish = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Finish)
-        Me.treefinancialtag = New System.Windows.Forms.DataGridView()
+        Me.treefinancialtag = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.treefinancialtag)
         Me.btnTag = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnTag)
         Me.CmbLabel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.CmbLabel)
-        Me.Tree_TamplateLabel = New System.Windows.Forms.DataGridView()
+        Me.Tree_TamplateLabel = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.Tree_TamplateLabel)
         Me.btn_Untag = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Untag)
@@ -655,7 +655,7 @@ Partial Class frm_FinancialTagging
         Me.cms_ribbon.Items.Add(Me.mnu_FootNote)
         Me.mnu_FootNotePrevious = New System.Windows.Forms.ToolStripMenuItem()
         Me.cms_ribbon.Items.Add(Me.mnu_FootNotePrevious)
-        Me.Grid_Financial = New System.Windows.Forms.DataGridView()
+        Me.Grid_Financial = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.Grid_Financial)
         Me.btn_Help = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
         Me.Controls.Add(Me.btn_Help)
@@ -678,11 +678,11 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.Treenode_AddPleaseSpecfiy_)
         Me.__nb7586d310e5efb1b7d10a917 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__nb7586d310e5efb1b7d10a917)
-        Me.GxgvInputSheetTreeGrid = New System.Windows.Forms.DataGridView()
+        Me.GxgvInputSheetTreeGrid = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.GxgvInputSheetTreeGrid)
         Me.lnk_Expand_one_level = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.lnk_Expand_one_level)
-        Me.RadGridView = New System.Windows.Forms.DataGridView()
+        Me.RadGridView = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.RadGridView)
         Me.Xpgrid = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
         Me.Controls.Add(Me.Xpgrid)
@@ -696,7 +696,7 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.btnLoadDocument)
         Me.btnOpenExcel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnOpenExcel)
-        Me.tgvw = New WebControl.WebTextBox()
+        Me.tgvw = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tgvw)
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnCancel)
@@ -844,15 +844,15 @@ Partial Class frm_FinancialTagging
     End Sub
     Friend WithEvents btn_SectorVedio As System.Windows.Forms.Button
     Friend WithEvents btn_Finish As System.Windows.Forms.Button
-    Friend WithEvents treefinancialtag As System.Windows.Forms.DataGridView
+    Friend WithEvents treefinancialtag As AdvancedDataGridView.TreeGridView
     Friend WithEvents btnTag As System.Windows.Forms.Button
     Friend WithEvents CmbLabel As System.Windows.Forms.Button
-    Friend WithEvents Tree_TamplateLabel As System.Windows.Forms.DataGridView
+    Friend WithEvents Tree_TamplateLabel As AdvancedDataGridView.TreeGridView
     Friend WithEvents btn_Untag As System.Windows.Forms.Button
     Friend WithEvents btn_Calculate As System.Windows.Forms.Button
     Friend WithEvents mnu_FootNote As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu_FootNotePrevious As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Grid_Financial As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid_Financial As AdvancedDataGridView.TreeGridView
     Friend WithEvents btn_Help As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
     Friend WithEvents mnu_ViewDetails As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents bgw_Process As System.ComponentModel.BackgroundWorker
@@ -864,15 +864,15 @@ Partial Class frm_FinancialTagging
     Friend WithEvents grd_statutory As System.Windows.Forms.DataGridView
     Friend WithEvents Treenode_AddPleaseSpecfiy_ As System.Windows.Forms.Button
     Friend WithEvents __nb7586d310e5efb1b7d10a917 As System.Windows.Forms.Button
-    Friend WithEvents GxgvInputSheetTreeGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents GxgvInputSheetTreeGrid As AdvancedDataGridView.TreeGridView
     Friend WithEvents lnk_Expand_one_level As System.Windows.Forms.Button
-    Friend WithEvents RadGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents RadGridView As AdvancedDataGridView.TreeGridView
     Friend WithEvents Xpgrid As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
     Friend WithEvents RadMenuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RadMenuItem14 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lnk_insert As System.Windows.Forms.Button
     Friend WithEvents btnLoadDocument As System.Windows.Forms.Button
     Friend WithEvents btnOpenExcel As System.Windows.Forms.Button
-    Friend WithEvents tgvw As WebControl.WebTextBox
+    Friend WithEvents tgvw As AdvancedDataGridView.TreeGridView
     Friend WithEvents btnCancel As System.Windows.Forms.Button
 End Class

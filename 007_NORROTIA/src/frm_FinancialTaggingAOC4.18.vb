@@ -130,7 +130,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' Follows saveData step by step, with the same keys, ids and grid writes; it is wired to
     ''' btnSaveNet and does not reset the cursor when Insert fails.
     ''' </summary>
-    Private Sub saveData_Net(ByVal p_node As AdvancedDataGridView.TreeGridNode, ByVal p_CYAmount As Double, ByVal p_PYAmount As Double) Handles btnSaveNet.ClickEvent
+    Private Sub saveData_Net(ByVal p_node As AdvancedDataGridView.TreeGridNode, ByVal p_CYAmount As Double, ByVal p_PYAmount As Double)
         Dim objBLL As New W23ACBLL.FinancialTag_BLL
         Dim l_nodeFinTag As AdvancedDataGridView.TreeGridNode
         Dim l_ParentId As Integer = 0

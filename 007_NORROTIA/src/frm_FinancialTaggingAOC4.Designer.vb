@@ -663,17 +663,17 @@ Partial Class frm_FinancialTaggingAOC4
         Me.CtxMenuXBRL.Items.Add(Me.mnu_TagSameRuleInNext)
         Me.mnu_ClearSameRuleInNext = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtxMenuXBRL.Items.Add(Me.mnu_ClearSameRuleInNext)
-        Me.tre_TransactionBS = New System.Windows.Forms.DataGridView()
+        Me.tre_TransactionBS = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tre_TransactionBS)
         Me.btn_AddEquityNodes = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_AddEquityNodes)
         Me.btn_Retrieve = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Retrieve)
-        Me._Grd1_TrGrd1 = New System.Windows.Forms.DataGridView()
+        Me._Grd1_TrGrd1 = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me._Grd1_TrGrd1)
         Me.btn_FeedLiab = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_FeedLiab)
-        Me.__n4d7b3ef7300acf70c892d832 = New System.Windows.Forms.DataGridView()
+        Me.__n4d7b3ef7300acf70c892d832 = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.__n4d7b3ef7300acf70c892d832)
         Me.Button17 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button17)
@@ -681,7 +681,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.CtxMenuXBRL.Items.Add(Me.MenuItem1)
         Me.MenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtxMenuXBRL.Items.Add(Me.MenuItem2)
-        Me.dgvMain = New System.Windows.Forms.DataGridView()
+        Me.dgvMain = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.dgvMain)
         Me.btnViewValue = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnViewValue)
@@ -720,7 +720,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.__n76041893ded822cad95e7825)
         Me.__nd26b715881de3752c4e857a1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
-        Me.tvList = New WebControl.WebTextBox()
+        Me.tvList = New System.Windows.Forms.TreeView()
         Me.Controls.Add(Me.tvList)
         Me.btnLoadPresentation = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnLoadPresentation)
@@ -732,7 +732,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.btnLoadTree)
         Me.btn_refresh = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
         Me.Controls.Add(Me.btn_refresh)
-        Me.dx_aocftagging = New System.Windows.Forms.DataGridView()
+        Me.dx_aocftagging = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.dx_aocftagging)
         Me.mnu_expandactivity = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtxMenuXBRL.Items.Add(Me.mnu_expandactivity)
@@ -748,7 +748,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.btnLoadWordDoc)
         Me.btnImportFromExcel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnImportFromExcel)
-        Me.dgr_ThoMo = New System.Windows.Forms.DataGridView()
+        Me.dgr_ThoMo = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.dgr_ThoMo)
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.Financial_tag_sheet2 = New AxOWC11.AxSpreadsheet()
@@ -1038,16 +1038,16 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents mnu_AddSameRuleToNext As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu_TagSameRuleInNext As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu_ClearSameRuleInNext As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tre_TransactionBS As System.Windows.Forms.DataGridView
+    Friend WithEvents tre_TransactionBS As AdvancedDataGridView.TreeGridView
     Friend WithEvents btn_AddEquityNodes As System.Windows.Forms.Button
     Friend WithEvents btn_Retrieve As System.Windows.Forms.Button
-    Friend WithEvents _Grd1_TrGrd1 As System.Windows.Forms.DataGridView
+    Friend WithEvents _Grd1_TrGrd1 As AdvancedDataGridView.TreeGridView
     Friend WithEvents btn_FeedLiab As System.Windows.Forms.Button
-    Friend WithEvents __n4d7b3ef7300acf70c892d832 As System.Windows.Forms.DataGridView
+    Friend WithEvents __n4d7b3ef7300acf70c892d832 As AdvancedDataGridView.TreeGridView
     Friend WithEvents Button17 As System.Windows.Forms.Button
     Friend WithEvents MenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents dgvMain As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvMain As AdvancedDataGridView.TreeGridView
     Friend WithEvents btnViewValue As System.Windows.Forms.Button
     Friend WithEvents AxWebButton As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
     Friend WithEvents Btn_ViewDetails As System.Windows.Forms.Button
@@ -1067,13 +1067,13 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents __nd2b626dae0c97499d0cc2bdc As System.Windows.Forms.Button
     Friend WithEvents __n76041893ded822cad95e7825 As System.Windows.Forms.Button
     Friend WithEvents __nd26b715881de3752c4e857a1 As System.Windows.Forms.Button
-    Friend WithEvents tvList As WebControl.WebTextBox
+    Friend WithEvents tvList As System.Windows.Forms.TreeView
     Friend WithEvents btnLoadPresentation As System.Windows.Forms.Button
     Friend WithEvents btnLoadFootnotes As System.Windows.Forms.Button
     Friend WithEvents btnLoadTagging As System.Windows.Forms.Button
     Friend WithEvents btnLoadTree As System.Windows.Forms.Button
     Friend WithEvents btn_refresh As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
-    Friend WithEvents dx_aocftagging As System.Windows.Forms.DataGridView
+    Friend WithEvents dx_aocftagging As AdvancedDataGridView.TreeGridView
     Friend WithEvents mnu_expandactivity As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents __n77adfc95029e73b173f60e55 As System.Windows.Forms.Button
     Friend WithEvents __nab897fbdedfa502b2d839b6a As System.Windows.Forms.Button
@@ -1081,6 +1081,6 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents btnTag As System.Windows.Forms.Button
     Friend WithEvents btnLoadWordDoc As System.Windows.Forms.Button
     Friend WithEvents btnImportFromExcel As System.Windows.Forms.Button
-    Friend WithEvents dgr_ThoMo As System.Windows.Forms.DataGridView
+    Friend WithEvents dgr_ThoMo As AdvancedDataGridView.TreeGridView
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
 End Class

@@ -119,9 +119,9 @@ Partial Public Class frm_Form2
     Friend WithEvents btn_Other As System.Windows.Forms.Button
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents btn_AddCash As System.Windows.Forms.Button
-    Friend WithEvents lst_Securities_to_whom_shares_allotted_for_cash As WebControl.WebTextBox
+    Friend WithEvents lst_Securities_to_whom_shares_allotted_for_cash As System.Windows.Forms.ListView
     Friend WithEvents btn_AddOtherThanCash As System.Windows.Forms.Button
-    Friend WithEvents ListView1 As WebControl.WebTextBox
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents txtGroupB1 As WebControl.WebTextBox
     Friend WithEvents txtGroupA1 As WebControl.WebTextBox
@@ -135,7 +135,7 @@ Partial Public Class frm_Form2
     Friend WithEvents txt_Form2_Cash_Debentures1 As WebControl.WebTextBox
     Friend WithEvents txt_Form2_Debentures3 As WebControl.WebTextBox
     Friend WithEvents btn_Form2_Edit As System.Windows.Forms.Button
-    Friend WithEvents grid_Form2_Cash As System.Windows.Forms.Button
+    Friend WithEvents grid_Form2_Cash As WebControl.WebCombo
     Friend WithEvents txtWhole_Time_Director As WebControl.WebTextBox
     Friend WithEvents __n1d862ab0c2c6246bdfa5a7e5 As WebControl.WebTextBox
     Friend WithEvents __nd10c8375d0a88efd1bb0fa1a As WebControl.WebTextBox
@@ -1041,11 +1041,11 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.btnClose)
         Me.btn_AddCash = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_AddCash)
-        Me.lst_Securities_to_whom_shares_allotted_for_cash = New WebControl.WebTextBox()
+        Me.lst_Securities_to_whom_shares_allotted_for_cash = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lst_Securities_to_whom_shares_allotted_for_cash)
         Me.btn_AddOtherThanCash = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_AddOtherThanCash)
-        Me.ListView1 = New WebControl.WebTextBox()
+        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.ListView1)
         Me.btnSave = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnSave)
@@ -1073,7 +1073,7 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.txt_Form2_Debentures3)
         Me.btn_Form2_Edit = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Form2_Edit)
-        Me.grid_Form2_Cash = New System.Windows.Forms.Button()
+        Me.grid_Form2_Cash = New WebControl.WebCombo()
         Me.Controls.Add(Me.grid_Form2_Cash)
         Me.txtWhole_Time_Director = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtWhole_Time_Director)

@@ -1628,7 +1628,7 @@ Partial Public Class frm_Form23
         Me.grb_blds_motore.PerformLayout()
         Me.btnAdd13 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnAdd13)
-        Me.Auditors_Report_NumGrid1 = New WebControl.WebTextBox()
+        Me.Auditors_Report_NumGrid1 = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.Auditors_Report_NumGrid1)
         Me.btnResolutionRefresh = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnResolutionRefresh)
@@ -1654,7 +1654,7 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.btn_GenerateForm23)
         Me.Button_AddLiqInfo = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button_AddLiqInfo)
-        Me.ListView_LiquidatorInfo = New WebControl.WebTextBox()
+        Me.ListView_LiquidatorInfo = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.ListView_LiquidatorInfo)
         Me.cmb_IndType = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmb_IndType)
@@ -2147,7 +2147,7 @@ Partial Public Class frm_Form23
     Friend WithEvents cmd_mt_save_close As System.Windows.Forms.Button
     Friend WithEvents btn_mt_cancel As System.Windows.Forms.Button
     Friend WithEvents btnAdd13 As System.Windows.Forms.Button
-    Friend WithEvents Auditors_Report_NumGrid1 As WebControl.WebTextBox
+    Friend WithEvents Auditors_Report_NumGrid1 As System.Windows.Forms.ListView
     Friend WithEvents btnResolutionRefresh As System.Windows.Forms.Button
     Friend WithEvents btnAdd14 As System.Windows.Forms.Button
     Friend WithEvents Details_Of_Agreement_NumGrid1 As System.Windows.Forms.ListView
@@ -2160,7 +2160,7 @@ Partial Public Class frm_Form23
     Friend WithEvents btn_Load As System.Windows.Forms.Button
     Friend WithEvents btn_GenerateForm23 As System.Windows.Forms.Button
     Friend WithEvents Button_AddLiqInfo As System.Windows.Forms.Button
-    Friend WithEvents ListView_LiquidatorInfo As WebControl.WebTextBox
+    Friend WithEvents ListView_LiquidatorInfo As System.Windows.Forms.ListView
     Friend WithEvents cmb_IndType As WebControl.WebCombo
     Friend WithEvents rbtn_IndSelcted As WebControl.WebRadioButton
     Friend WithEvents rbtn_IndNotSelected As WebControl.WebRadioButton

@@ -1196,9 +1196,9 @@ Partial Class frm_Form32
         Me.__nbeead77994cf573341ec17b5.PerformLayout()
         ' The form's own layout resumes last, after every child container has been resumed,
         ' matching the order in which they were suspended.
-        Me.__nf299791cddd3d6664f667084 = New System.Windows.Forms.DataGridView()
+        Me.__nf299791cddd3d6664f667084 = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.__nf299791cddd3d6664f667084)
-        Me.__ndc0e9c3658a1a3ed1ec94274 = New System.Windows.Forms.DataGridView()
+        Me.__ndc0e9c3658a1a3ed1ec94274 = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
         Me.__n2b4c342f5433ebe591a1da77 = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.__n2b4c342f5433ebe591a1da77)
@@ -1404,8 +1404,8 @@ Partial Class frm_Form32
 
     End Sub
 
-    Friend WithEvents __nf299791cddd3d6664f667084 As System.Windows.Forms.DataGridView
-    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As System.Windows.Forms.DataGridView
+    Friend WithEvents __nf299791cddd3d6664f667084 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As GenericDataGridView.GenericDataGridView
     Friend WithEvents __n2b4c342f5433ebe591a1da77 As System.Windows.Forms.CheckBox
     Friend WithEvents __n01ba4719c80b6fe911b091a7 As System.Windows.Forms.CheckBox
     Friend WithEvents __n83891d7fe85c33e52c8b4e58 As System.Windows.Forms.Button

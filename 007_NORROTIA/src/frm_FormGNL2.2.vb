@@ -217,7 +217,7 @@ Partial Public Class frm_FormGNL2
         bkw_loaddata.RunWorkerAsync()
     End Sub
 
-    Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Close.Click
+    Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Close.Click, __nca358758f6d27e6cf4527293.Click
         Me.Close()
     End Sub
 

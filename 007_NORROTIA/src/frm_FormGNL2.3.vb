@@ -199,7 +199,7 @@ Partial Public Class frm_FormGNL2
     ''' reports the outcome. The overloads below depend on oBLL being created first, and it is
     ''' released at the end, so they are usable only inside this method.
     ''' </summary>
-    Private Sub Save()
+    Private Sub Save() Handles __n67586e98fad27da0b9968bc0.Click
         oFrm_waitComp = New frm_wait
         ' DoEvents after Show lets the wait form paint before the blocking work starts.
         oFrm_waitComp.Show()

@@ -326,7 +326,7 @@ Partial Public Class frm_FormGNL2
     ''' code 65 still passes. The last line forces code 19 through, although neither range contains
     ''' it.
     ''' </summary>
-    Private Sub TextBox14_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox14.KeyPress
+    Private Sub TextBox14_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox14.KeyPress, __nd26b715881de3752c4e857a1.KeyPress
         If TextBox14.Text.Length = 8 Then
             If Asc(e.KeyChar) > 65 And Asc(e.KeyChar) < 123 Then
                 e.Handled = True
@@ -348,7 +348,7 @@ Partial Public Class frm_FormGNL2
     ''' and checked. If the period end itself is unchecked, that copy is then overridden:
     ''' DateTimePicker8 is reset to the current date and unchecked.
     ''' </summary>
-    Private Sub DateTimePicker2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.TextChanged
+    Private Sub DateTimePicker2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.TextChanged, __nee9040f65c341855e070ff43.TextChanged
         If rd12.Checked Then
             DateTimePicker8.Value = DateTimePicker2.Value
             DateTimePicker8.Checked = True

@@ -1357,7 +1357,7 @@ Partial Class frm_FormGNL2
         Me.Controls.Add(Me.chk_option15)
         Me.rbt_lumpsum = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rbt_lumpsum)
-        Me.txt_hire_date = New WebControl.WebTextBox()
+        Me.txt_hire_date = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.txt_hire_date)
         Me.txt_signature = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_signature)
@@ -1370,7 +1370,7 @@ Partial Class frm_FormGNL2
         Me.Controls.Add(Me.btn_WordUploadtemp)
         Me.TextBox14 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox14)
-        Me.DateTimePicker2 = New WebControl.WebTextBox()
+        Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.DateTimePicker2)
         Me.dqs = New UIComponents.GradientPanel()
         Me.dqt = New System.Windows.Forms.TabControl()
@@ -1852,12 +1852,12 @@ Partial Class frm_FormGNL2
     Friend WithEvents chk_option14 As System.Windows.Forms.CheckBox
     Friend WithEvents chk_option15 As System.Windows.Forms.CheckBox
     Friend WithEvents rbt_lumpsum As WebControl.WebRadioButton
-    Friend WithEvents txt_hire_date As WebControl.WebTextBox
+    Friend WithEvents txt_hire_date As System.Windows.Forms.DateTimePicker
     Friend WithEvents txt_signature As WebControl.WebTextBox
     Friend WithEvents bgr_Costruisci As System.ComponentModel.BackgroundWorker
     Friend WithEvents pnl_main As System.Windows.Forms.Panel
     Friend WithEvents btn_Flow As System.Windows.Forms.Button
     Friend WithEvents btn_WordUploadtemp As System.Windows.Forms.Button
     Friend WithEvents TextBox14 As WebControl.WebTextBox
-    Friend WithEvents DateTimePicker2 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
 End Class

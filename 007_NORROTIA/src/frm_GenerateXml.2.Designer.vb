@@ -110,7 +110,7 @@ Partial Class frm_GenerateXml
     Friend WithEvents rdo_have_srn_no As System.Windows.Forms.RadioButton
     Friend WithEvents btn_generate As System.Windows.Forms.Button
     Friend WithEvents dgv_Quotes As System.Windows.Forms.DataGridView
-    Friend WithEvents txt_Quotes As WebControl.WebTextBox
+    Friend WithEvents txt_Quotes As System.Windows.Forms.DateTimePicker
     Friend WithEvents Chk_Auditor As System.Windows.Forms.CheckBox
     Friend WithEvents Chk_Auditor_Firm As System.Windows.Forms.CheckBox
     Friend WithEvents chk_Auditor_Directors_Signing As System.Windows.Forms.CheckBox
@@ -795,7 +795,7 @@ Partial Class frm_GenerateXml
         Me.Controls.Add(Me.btn_generate)
         Me.dgv_Quotes = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.dgv_Quotes)
-        Me.txt_Quotes = New WebControl.WebTextBox()
+        Me.txt_Quotes = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.txt_Quotes)
         Me.Chk_Auditor = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.Chk_Auditor)

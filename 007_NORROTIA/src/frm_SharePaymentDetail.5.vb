@@ -80,7 +80,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' Each of the three radio handlers passes its own code to UpdateChangedDateRadio: 1 for the
     ''' pay date, 2 for flag date 1, 3 for flag date 2, and 0 whenever its radio is cleared.
     ''' </summary>
-    Private Sub rdoAltNP_PayDate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayDate.CheckedChanged
+    Private Sub rdoAltNP_PayDate_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayDate.ValueChanged
         If rdoAltNP_PayDate.Checked Then
             UpdateChangedDateRadio(1)
         Else
@@ -88,14 +88,14 @@ Partial Public Class frm_SharePaymentDetail
         End If
 
     End Sub
-    Private Sub rdoAltNP_PayFlagDate1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayFlagDate1.CheckedChanged
+    Private Sub rdoAltNP_PayFlagDate1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayFlagDate1.ValueChanged
         If rdoAltNP_PayFlagDate1.Checked Then
             UpdateChangedDateRadio(2)
         Else
             UpdateChangedDateRadio(0)
         End If
     End Sub
-    Private Sub rdoAltNP_PayFlagDate2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayFlagDate2.CheckedChanged
+    Private Sub rdoAltNP_PayFlagDate2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoAltNP_PayFlagDate2.ValueChanged
         If rdoAltNP_PayFlagDate2.Checked Then
             UpdateChangedDateRadio(3)
         Else

@@ -906,11 +906,11 @@ Partial Class frm_SharePaymentDetail
         Me.Controls.Add(Me.dgvNextPayment)
         Me.cboNextPayment = New WebControl.WebCombo()
         Me.Controls.Add(Me.cboNextPayment)
-        Me.rdoAltNP_PayDate = New System.Windows.Forms.RadioButton()
+        Me.rdoAltNP_PayDate = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.rdoAltNP_PayDate)
-        Me.rdoAltNP_PayFlagDate1 = New System.Windows.Forms.RadioButton()
+        Me.rdoAltNP_PayFlagDate1 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.rdoAltNP_PayFlagDate1)
-        Me.rdoAltNP_PayFlagDate2 = New System.Windows.Forms.RadioButton()
+        Me.rdoAltNP_PayFlagDate2 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.rdoAltNP_PayFlagDate2)
         Me.gpnlTitle = New UIComponents.GradientPanel()
         Me.btnFind = New System.Windows.Forms.Button()
@@ -1155,7 +1155,7 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents ChkAll As System.Windows.Forms.CheckBox
     Friend WithEvents dgvNextPayment As System.Windows.Forms.DataGridView
     Friend WithEvents cboNextPayment As WebControl.WebCombo
-    Friend WithEvents rdoAltNP_PayDate As System.Windows.Forms.RadioButton
-    Friend WithEvents rdoAltNP_PayFlagDate1 As System.Windows.Forms.RadioButton
-    Friend WithEvents rdoAltNP_PayFlagDate2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoAltNP_PayDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdoAltNP_PayFlagDate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdoAltNP_PayFlagDate2 As System.Windows.Forms.DateTimePicker
 End Class

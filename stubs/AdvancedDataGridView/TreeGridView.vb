@@ -291,6 +291,16 @@ Namespace AdvancedDataGridView
         Public Property DataColumnsTable() As DataTable
         Public Property DataConnection() As IDbConnection
 
+        ''' <summary>The node a grid row stands for (Nothing for a row that is no node).</summary>
+        Public Function GetNodeForRow(ByVal row As DataGridViewRow) As TreeGridNode
+            Return TryCast(row, TreeGridNode)
+        End Function
+
+        Public Function GetNodeForRow(ByVal index As Integer) As TreeGridNode
+            If index < 0 OrElse index >= Me.Rows.Count Then Return Nothing
+            Return TryCast(Me.Rows(index), TreeGridNode)
+        End Function
+
         Friend Sub RaiseNodeExpanding(ByVal e As ExpandingEventArgs)
             RaiseEvent NodeExpanding(Me, e)
         End Sub

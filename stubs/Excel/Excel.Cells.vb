@@ -11,6 +11,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property DisplayAlerts As Boolean = True
         Public Property ScreenUpdating As Boolean = True
         Public Property DisplayFormulaBar As Boolean = True
+        Public Property EditDirectlyInCell As Boolean = True
         Public ReadOnly Property ActiveWindow As New Window()
         ''' <summary>The range last selected (Range.Select) in any workbook of this application.</summary>
         Public Property Selection As Object
@@ -126,6 +127,13 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Index As Integer
             Get
                 Return Book.Sheets.IndexOf(Me)
+            End Get
+        End Property
+
+        ''' <summary>mysheet("B5") is mysheet.Range("B5").</summary>
+        Default Public ReadOnly Property Item(Cell1 As Object, Optional Cell2 As Object = Nothing) As Range
+            Get
+                Return Range(Cell1, Cell2)
             End Get
         End Property
 

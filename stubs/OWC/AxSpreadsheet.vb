@@ -49,6 +49,10 @@ Namespace AxMicrosoft.Office.Interop.Owc11
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public Property OcxState As AxHost.State
 
+        ''' <summary>OWC's data binding source; the stand-in binds nothing.</summary>
+        <Browsable(False)>
+        Public Property DataSource As Object
+
         Public ReadOnly Property ActiveSheet As Worksheet
             Get
                 Return _book.Active

@@ -335,25 +335,28 @@ Namespace Microsoft.Office.Interop.Owc11
         Public ReadOnly Property Font As New Font()
         Public ReadOnly Property Interior As New Interior()
 
-        Public Sub [Select]()
+        Public Function [Select]() As Object
             Sheet.Owner.Active = Sheet
             Sheet.Owner.Selected = CType(Me, Range)
-        End Sub
+            Return True
+        End Function
 
-        Public Sub Activate()
-            [Select]()
-        End Sub
+        Public Function Activate() As Object
+            Return [Select]()
+        End Function
 
-        Public Sub ClearContents()
+        Public Function ClearContents() As Object
             For Each k In Sheet.Cells0.Keys.Where(Function(x) x.Row >= R1 AndAlso x.Row <= R2 AndAlso x.Col >= C1 AndAlso x.Col <= C2).ToList()
                 Sheet.SetCell(k.Row, k.Col, Nothing)
             Next
-        End Sub
+            Return True
+        End Function
 
         ''' <summary>Deletes whole rows (the rows below move up); on other ranges, clears them.</summary>
-        Public Sub Delete(Optional Shift As Object = Nothing)
+        Public Function Delete(Optional Shift As Object = Nothing) As Object
             If Mode = 1 Then Sheet.DeleteRows(R1, R2) Else ClearContents()
-        End Sub
+            Return True
+        End Function
 
         ''' <summary>Copies the values to this program's own clipboard; Paste puts them from this range's first cell on.</summary>
         Public Sub Copy(Optional Destination As Object = Nothing)

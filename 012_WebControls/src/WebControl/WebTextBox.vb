@@ -225,6 +225,7 @@ Namespace WebControl
             End Get
             Set(ByVal value As INPUTTYPES_SETTINGS)
                 m_InputType = value
+                If MyBase.NumericOnly <> IsNumericType Then MyBase.NumericOnly = IsNumericType
                 ApplyNumericRules()
             End Set
         End Property
@@ -332,7 +333,6 @@ Namespace WebControl
 
         Private Sub ApplyNumericRules()
             MyBase.DecimalPlace = CShort(DecimalPlaces)
-            If MyBase.NumericOnly <> IsNumericType Then MyBase.NumericOnly = IsNumericType
         End Sub
 
         ''' <summary>True when the character may be typed under the current InputType (numeric types are filtered by the base).</summary>

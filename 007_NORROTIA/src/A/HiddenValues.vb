@@ -1,0 +1,26 @@
+' Plain stand-in for the hidden-value calls A.k.sj, A.j.re, A.j.aaos and A.j.aaor that the screens
+' make. The values they hand out are hidden and nothing here holds them: each returns the empty
+' value of its type ("" or 0).
+Namespace Global.A
+
+    Friend NotInheritable Class k
+        Friend Shared Function sj(ByVal n As Integer) As String
+            Return ""
+        End Function
+    End Class
+
+    Friend NotInheritable Class j
+        Friend Shared Function re(ByVal n As Integer) As Integer
+            Return 0
+        End Function
+
+        Friend Shared Function aaos(ByVal n As Integer) As Double
+            Return 0
+        End Function
+
+        Friend Shared Function aaor(ByVal n As Integer) As Single
+            Return 0
+        End Function
+    End Class
+
+End Namespace
