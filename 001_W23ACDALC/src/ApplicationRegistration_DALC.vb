@@ -1,161 +1,127 @@
-Imports System.Data.OleDb
 ''' <summary>
-''' The registration held in the organisation database: one AppRegistration row (registration id,
-''' key, year, date, number of users, software type) and the AppClient rows naming the machines
-''' the server serves. Nothing here makes or accepts a key: it only reads and stores what the
-''' registration screens hand over, and with no registration stored every check refuses.
+''' The registration the server window (WMCASRV) holds for its clients: it reads the registration
+''' from its licence check and hands each value in through the Set methods; the clients read them
+''' back through GetRemotClassObject. The values live in the process for as long as it runs.
+''' Nothing here makes or accepts a key: it only keeps what the server hands in, and with nothing
+''' handed in every check refuses.
 ''' </summary>
 Public Class ApplicationRegistration_DALC
 
-    Private Const TBL_REG As String = "AppRegistration"
-    Private Const TBL_CLIENT As String = "AppClient"
-    Private ConString As String
+    Private Shared s_IsCombo As Boolean = False
+    Private Shared s_RegistrationYear As Integer = 0
+    Private Shared s_RegistrationDate As Long = 0
+    Private Shared s_SrvCurrentDate As Long = 0
+    Private Shared s_RegId As String = ""
+    Private Shared s_CDKey As String = ""
+    Private Shared s_NoofUser As Integer = 0
+    Private Shared s_UserList As String = ""
+    Private Shared s_SoftwareType As String = ""
 
-    Public Sub New()
-        ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "Admin", DatabaseSetup.DBCompPwd, DatabaseSetup.DBOrganisation)
-        ConString = DatabaseSetup.DBOrganisation
+    Public Sub SetIsCombo(ByVal IsCombo As Boolean)
+        s_IsCombo = IsCombo
     End Sub
-
-    ''' <summary>
-    ''' The stored value of one AppRegistration column, or Nothing when no row is stored.
-    ''' </summary>
-    Private Function ReadValue(ByVal Column As String) As Object
-        Dim con As New ConClass(ConString)
-        Try
-            If con.Open Then
-                Dim cmd As New OleDbCommand("SELECT " & Column & " FROM " & TBL_REG)
-                Dim v As Object = con.ExecuteScalar(cmd)
-                If v Is Nothing OrElse IsDBNull(v) Then Return Nothing
-                Return v
-            End If
-        Catch ex As Exception
-        Finally
-            con.Close()
-        End Try
-        Return Nothing
-    End Function
-
-    ''' <summary>
-    ''' Writes the given columns into the one AppRegistration row, adding the row when none is
-    ''' stored. Values go in as parameters.
-    ''' </summary>
-    Private Sub WriteValues(ByVal Columns() As String, ByVal Values() As Object)
-        Dim con As New ConClass(ConString)
-        Try
-            If con.Open Then
-                Dim cnt As Object = con.ExecuteScalar(New OleDbCommand("SELECT COUNT(*) FROM " & TBL_REG))
-                Dim cmd As New OleDbCommand
-                If cnt Is Nothing OrElse IsDBNull(cnt) OrElse CInt(cnt) = 0 Then
-                    cmd.CommandText = "INSERT INTO " & TBL_REG & " (" & String.Join(",", Columns) & ") VALUES (" & String.Join(",", Enumerable.Repeat("?", Columns.Length)) & ")"
-                Else
-                    cmd.CommandText = "UPDATE " & TBL_REG & " SET " & String.Join(",", Columns.Select(Function(c) c & "=?")) & ""
-                End If
-                For i As Integer = 0 To Columns.Length - 1
-                    cmd.Parameters.Add(DatabaseSetup.AddParameter(Columns(i), Values(i), IIf(TypeOf Values(i) Is String, OleDbType.VarWChar, OleDbType.Double)))
-                Next
-                con.ExecuteNonQuery(cmd)
-            End If
-        Catch ex As Exception
-        Finally
-            con.Close()
-        End Try
-    End Sub
-
     Public Function GetIsCombo() As Boolean
-        Return False
+        Return s_IsCombo
     End Function
 
-    ''' <summary>
-    ''' This machine's date as yyyyMMdd.
-    ''' </summary>
-    Public Function GetSrvCurrentDate() As Integer
-        Return CInt(Date.Today.ToString("yyyyMMdd"))
+    Public Sub SetSrvCurrentDate(ByVal SrvCurrentDate As Long)
+        s_SrvCurrentDate = SrvCurrentDate
+    End Sub
+    Public Function GetSrvCurrentDate() As Long
+        Return s_SrvCurrentDate
     End Function
 
-    Public Function GetRegistrationDate() As Integer
-        Return CInt(Val(ReadValue("RegDate")))
+    Public Sub SetRegistrationDate(ByVal RegistrationDate As Long)
+        s_RegistrationDate = RegistrationDate
+    End Sub
+    Public Function GetRegistrationDate() As Long
+        Return s_RegistrationDate
     End Function
 
+    Public Sub SetRegistrationYear(ByVal RegistrationYear As Integer)
+        s_RegistrationYear = RegistrationYear
+    End Sub
     Public Function GetRegistrationYear() As Integer
-        Return CInt(Val(ReadValue("RegYear")))
+        Return s_RegistrationYear
     End Function
 
+    Public Sub SetRegId(ByVal RegId As String)
+        s_RegId = RegId
+    End Sub
     Public Function GetRegId() As String
-        Dim v As Object = ReadValue("RegId")
-        Return IIf(v Is Nothing, "", CStr(v))
-    End Function
-
-    Public Function GetCDKey() As String
-        Dim v As Object = ReadValue("CDKey")
-        Return IIf(v Is Nothing, "", CStr(v))
+        Return s_RegId
     End Function
 
     Public Sub SetCDKey(ByVal CDKey As String)
-        WriteValues(New String() {"CDKey"}, New Object() {CDKey})
+        s_CDKey = CDKey
+    End Sub
+    Public Function GetCDKey() As String
+        Return s_CDKey
+    End Function
+
+    Public Sub SetNoofUser(ByVal NoofUser As Integer)
+        s_NoofUser = NoofUser
+    End Sub
+    Public Function GetNoofUser() As Integer
+        Return s_NoofUser
+    End Function
+
+    ''' <summary>
+    ''' The machines the server serves, each as &lt;SystemName&gt;name&lt;/SystemName&gt; (the form the
+    ''' server window saves them in).
+    ''' </summary>
+    Public Sub SetUserList(ByVal UserList As String)
+        s_UserList = UserList
     End Sub
 
-    Public Function GetNoofUser() As Integer
-        Return CInt(Val(ReadValue("NoOfUser")))
-    End Function
-
     ''' <summary>
-    ''' True when the machine is named in AppClient.
+    ''' True when the machine is named in the user list.
     ''' </summary>
     Public Function CheckValidClint(ByVal Clintname As String) As Boolean
-        Dim con As New ConClass(ConString)
-        Try
-            If con.Open Then
-                Dim cmd As New OleDbCommand("SELECT COUNT(*) FROM " & TBL_CLIENT & " WHERE ClientName=?")
-                cmd.Parameters.Add(DatabaseSetup.AddParameter("ClientName", Clintname, OleDbType.VarWChar))
-                Dim v As Object = con.ExecuteScalar(cmd)
-                Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CInt(v) > 0
-            End If
-        Catch ex As Exception
-        Finally
-            con.Close()
-        End Try
-        Return False
+        If String.IsNullOrEmpty(Clintname) OrElse String.IsNullOrEmpty(s_UserList) Then Return False
+        Return s_UserList.IndexOf("<SystemName>" & Clintname & "</SystemName>", StringComparison.OrdinalIgnoreCase) >= 0
     End Function
 
     ''' <summary>
-    ''' True when the organisation database can be opened.
+    ''' The data layer runs in this process, so it always answers.
     ''' </summary>
     Public Function IsServerConnected() As Boolean
-        Dim con As New ConClass(ConString)
-        Try
-            Return con.Open
-        Catch ex As Exception
-            Return False
-        Finally
-            con.Close()
-        End Try
+        Return True
     End Function
 
+    ''' <summary>
+    ''' Hands back the year and user count held for this registration id and software type; 0 for
+    ''' any other.
+    ''' </summary>
     Public Sub ReadRegistrationInfo(ByRef SavedFyear As Double, ByRef SavedNoOfUser As Integer, ByVal RegistrtionID As String, ByVal Softwatetype As String)
         SavedFyear = 0
         SavedNoOfUser = 0
-        If GetRegId() <> RegistrtionID OrElse RegistrtionID = "" Then Exit Sub
-        Dim t As Object = ReadValue("SoftwareType")
-        If t IsNot Nothing AndAlso CStr(t) <> Softwatetype Then Exit Sub
-        SavedFyear = Val(ReadValue("RegYear"))
-        SavedNoOfUser = CInt(Val(ReadValue("NoOfUser")))
+        If RegistrtionID = "" OrElse RegistrtionID <> s_RegId Then Exit Sub
+        If s_SoftwareType <> "" AndAlso Softwatetype <> s_SoftwareType Then Exit Sub
+        SavedFyear = s_RegistrationYear
+        SavedNoOfUser = s_NoofUser
     End Sub
 
     Public Sub SaveRegistrationInfo(ByRef ActivedYear As Double, ByRef NoOfUser As Integer, ByVal RegistrtionID As String, ByVal Softwatetype As String)
-        WriteValues(New String() {"RegId", "RegYear", "NoOfUser", "SoftwareType", "RegDate"}, New Object() {RegistrtionID, ActivedYear, CDbl(NoOfUser), Softwatetype, CDbl(GetSrvCurrentDate())})
+        s_RegId = RegistrtionID
+        s_RegistrationYear = CInt(ActivedYear)
+        s_NoofUser = NoOfUser
+        s_SoftwareType = Softwatetype
     End Sub
 
     Public Sub SaveActKeyCommon(ByVal CDKey As String, ByVal NoOfUser As Integer, ByVal RegistrationID As String)
-        WriteValues(New String() {"CDKey", "NoOfUser", "RegId"}, New Object() {CDKey, CDbl(NoOfUser), RegistrationID})
+        s_CDKey = CDKey
+        s_NoofUser = NoOfUser
+        s_RegId = RegistrationID
     End Sub
 
     ''' <summary>
-    ''' True (the program must close) unless a registration with this id and a key is stored and
-    ''' this machine is a known client. No hours remain outside a registration.
+    ''' True (the program must close) unless a key is held for this registration id and the
+    ''' machine is in the user list. No hours remain outside a registration.
     ''' </summary>
     Public Function IsExitApplication(ByVal ClientName As String, ByVal IsInternetAvailable As Boolean, ByRef RemainingHours As Long, ByVal RegistrtionID As String) As Boolean
         RemainingHours = 0
-        If RegistrtionID = "" OrElse GetRegId() <> RegistrtionID OrElse GetCDKey() = "" Then Return True
+        If RegistrtionID = "" OrElse RegistrtionID <> s_RegId OrElse s_CDKey = "" Then Return True
         Return Not CheckValidClint(ClientName)
     End Function
 

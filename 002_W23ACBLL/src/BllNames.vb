@@ -85,7 +85,8 @@ Friend Module BllCaptions
         Return ""
     End Function
 
-    Public Function FormatDbExptnMsg(ByVal Code As Integer, ByVal Operation As String) As String
+    Public Function FormatDbExptnMsg(Optional ByVal Code As Integer = 0, Optional ByVal Operation As String = "") As String
+        If Operation = "" Then Return "Database error"
         Return "Database error in " & Operation
     End Function
 

@@ -707,7 +707,7 @@ End Class
     ''' Zeroes every field, so MeetmasterId stays 0 until SetMasterId or the property assigns it.
     ''' </summary>
     Public Sub New()
-        MyBase.New(15)
+        MyBase.New(14)
         Id = 0
         DirectorID = 0
         Attend = 0

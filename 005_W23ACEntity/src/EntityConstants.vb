@@ -660,10 +660,12 @@ Friend Module EntityConstants
     Public Const F_TemlateMaster_FlagN3 As Long = 0
     Public Const F_TemlateMaster_ID As Long = 0
     Public Const F_TemlateMaster_TempTypeN As Long = 0
-    Public Const G_TBLDEBENTURETRNSFER As String = "TBLDEBENTURETRNSFER"
+    ' Column count handed to EntityBaseNew.
+    Public Const G_TBLDEBENTURETRNSFER As Integer = 19
     Public Const G_TBLDTLOFStock As String = "TBLDTLOFStock"
     Public Const G_TBLHOLDINGTABLE As String = "TBLHOLDINGTABLE"
-    Public Const G_TBLOTHERDIRECTOR As String = "TBLOTHERDIRECTOR"
+    ' Column count handed to EntityBaseNew.
+    Public Const G_TBLOTHERDIRECTOR As Integer = 11
     Public Const G_TBLPRINCIPLEBUSS As String = "TBLPRINCIPLEBUSS"
     Public Const Lbl_AccountType As String = "AccountType"
     Public Const Lbl_Amount As String = "Amount"
@@ -698,7 +700,8 @@ Friend Module EntityConstants
     Public Const T_CapitalStructure As String = "CapitalStructure"
     Public Const T_EquityShareBreakup As String = "EquityShareBreakup"
     Public Const T_TemlateMaster As String = "TemlateMaster"
-    Public Const Tbl_PromoterMGT9_21 As String = "Tbl_PromoterMGT9_21"
+    ' Column count handed to EntityBaseNew.
+    Public Const Tbl_PromoterMGT9_21 As Integer = 15
     Public Const Tbl_Well23DirectorAdd As String = "Tbl_Well23DirectorAdd"
     Public Const Tbl_patiSubscriber_26 As String = "Tbl_patiSubscriber_26"
     Public Const TemlateMaster_DT_DelFlag As OleDbType = OleDbType.Integer
@@ -713,7 +716,8 @@ Friend Module EntityConstants
     Public Const TemlateMaster_DT_TempTypeN As OleDbType = OleDbType.Integer
     Public Const TemlateMaster_DT_TempTypeS As OleDbType = OleDbType.VarChar
     Public Const TemlateMaster_DT_TemplateName As OleDbType = OleDbType.VarChar
-    Public Const adtmca_14 As String = "adtmca_14"
+    ' Column count handed to EntityBaseNew.
+    Public Const adtmca_14 As Integer = 8
     Public Const adtmca_32 As String = "adtmca_32"
     Public Const adtmca_38 As String = "adtmca_38"
     Public Const adtmca_39 As String = "adtmca_39"

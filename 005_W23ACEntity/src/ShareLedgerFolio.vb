@@ -11,10 +11,10 @@ Public Class ShareLedgerFolio
     Inherits EntityBaseNew
     ''' <summary>
     ''' Sets every property to zero or an empty string, so no column reads as Nothing before a
-    ''' caller fills it in. The value 3100 is passed unchanged to the EntityBaseNew constructor.
+    ''' caller fills it in. Its 25 columns are handed to the EntityBaseNew constructor.
     ''' </summary>
     Public Sub New()
-        MyBase.New(3100)
+        MyBase.New(25)
         Me.Id = 0
         Me.AuthcapialMasterId = 0
         Me.ShareAllotmentId = 0

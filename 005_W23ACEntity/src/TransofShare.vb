@@ -9,11 +9,11 @@ Imports W23Methods
 Public Class TransofShare
     Inherits EntityBaseNew
     ''' <summary>
-    ''' Zeroes numeric properties and empties string ones, so no column starts as Nothing. The value
-    ''' 24600 is passed unchanged to the EntityBaseNew constructor.
+    ''' Zeroes numeric properties and empties string ones, so no column starts as Nothing. The
+    ''' column count, 36, is handed to the EntityBaseNew constructor.
     ''' </summary>
     Public Sub New()
-        MyBase.New(24600)
+        MyBase.New(36)
         Me.Id = 0
         Me.TranscateId = 0
         Me.MemberId = 0

@@ -9,9 +9,8 @@ Partial Class Frm_ShareHolding
     Friend WithEvents __n557c754d26e2667287367a85 As System.Windows.Forms.TextBox
     ''' <summary>
     ''' First of the first total's fourteen addends, which run through __n0d95dedc99951bc847fe9999
-    ''' in summation order. Only the seven from __n0d8956e2d0bb1d75564b4539 to
-    ''' __n0dcf836e8c7001d0faf4a4b2 have TextChanged handlers. Changing this box, or any of the
-    ''' other six unwatched ones, leaves the total as last computed until a watched box changes.
+    ''' in summation order. The ten from __n0d8956e2d0bb1d75564b4539 on have TextChanged handlers
+    ''' here; the first four are watched in the .11 piece.
     ''' </summary>
     Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As System.Windows.Forms.TextBox
     Friend WithEvents __ne4c4dc8820db4972223043f6 As System.Windows.Forms.TextBox
@@ -122,10 +121,10 @@ Partial Class Frm_ShareHolding
     End Sub
 
     ''' <summary>
-    ''' Last watched addend of the first total. The boxes declared after it, up to
-    ''' __n0d95dedc99951bc847fe9999, are summed here but raise no recompute themselves.
+    ''' Last watched addend of the first total; it also watches the three boxes declared after it,
+    ''' up to __n0d95dedc99951bc847fe9999.
     ''' </summary>
-    Private Sub gxb(ByVal e As Object, ByVal i As System.EventArgs) Handles __n0dcf836e8c7001d0faf4a4b2.TextChanged
+    Private Sub gxb(ByVal e As Object, ByVal i As System.EventArgs) Handles __n0dcf836e8c7001d0faf4a4b2.TextChanged, __n6a8c6e8627af70589f2df105.TextChanged, __nd4742fc9b7592275e32b20f7.TextChanged, __n0d95dedc99951bc847fe9999.TextChanged
         Me.__n557c754d26e2667287367a85.Text = Val(Me.__n36a9e7f1c95b82ffb99743e0.Text) + Val(Me.__ne4c4dc8820db4972223043f6.Text) + Val(Me.__n0bccb20c1e6954898629a4af.Text) + Val(Me.__nf028317dba283095d41cf211.Text) + Val(Me.__n0d8956e2d0bb1d75564b4539.Text) + Val(Me.__n97eafe52c20479ce5d2e4479.Text) + Val(Me.__n8d5e7ecfce08e1f05caf21a2.Text) + Val(Me.__n2e02f7288d8ba05c1d03e7f5.Text) + Val(Me.__nf700d2c90e33a34b079f7004.Text) + Val(Me.__n9385514d971afeefb74d9e1a.Text) + Val(Me.__n0dcf836e8c7001d0faf4a4b2.Text) + Val(Me.__n6a8c6e8627af70589f2df105.Text) + Val(Me.__nd4742fc9b7592275e32b20f7.Text) + Val(Me.__n0d95dedc99951bc847fe9999.Text)
     End Sub
 

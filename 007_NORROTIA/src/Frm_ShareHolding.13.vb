@@ -98,9 +98,9 @@ Partial Public Class Frm_ShareHolding
 
     ''' <summary>
     ''' Last of the six handlers that share the fourteen-box formula; each writes the same result
-    ''' box.
+    ''' box. It also watches the last two addends.
     ''' </summary>
-    Private Sub Calculate_JumlahTanah6(sender As System.Object, e As System.EventArgs) Handles __nca48add3f02da5be26aadd79.TextChanged
+    Private Sub Calculate_JumlahTanah6(sender As System.Object, e As System.EventArgs) Handles __nca48add3f02da5be26aadd79.TextChanged, __n119ff5c74427f49a44cb3fac.TextChanged, __n9a3fbafcc66820020707730a.TextChanged
 
         __nb94f82274fe77dff278988a9.Text = CType(Val(__n2f0fd1e89b8de1d57292742e.Text) + Val(__n49958ca2e72a5dc877c0fa9f.Text) +
                                                Val(__n86cf384458ee22739ac999ee.Text) + Val(__nace2f803026668b66bf08686.Text) +

@@ -9,12 +9,12 @@ Partial Public Class Frm_ShareHolding
     ''' txtsajprevPref, so editing any one box recomputes from all three. Val reads only a leading
     ''' number and gives 0 for empty or non-numeric text; for example "12abc", "" and "3" give 15.
     ''' </summary>
-    Private Sub TotalSharesHeld(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsajpreprefs.TextChanged
+    Private Sub TotalSharesHeld(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsajpreprefs.TextChanged, __n05565904fe65aa6c49626e54.TextChanged
         txtsajprevtot.Text = Val(txtsajpreprefs.Text) + Val(txtsajprevModes.Text) + Val(txtsajprevPref.Text)
 
     End Sub
 
-    Private Sub TotalSharesHeld2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsajprevModes.TextChanged
+    Private Sub TotalSharesHeld2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsajprevModes.TextChanged, __naa885d1d2fc9879a4af1d726.TextChanged
         txtsajprevtot.Text = Val(txtsajpreprefs.Text) + Val(txtsajprevModes.Text) + Val(txtsajprevPref.Text)
     End Sub
 
@@ -27,11 +27,11 @@ Partial Public Class Frm_ShareHolding
     ''' Same pattern as above: any change in the three sub boxes rewrites txtsAJ6S_tot from all
     ''' three values.
     ''' </summary>
-    Private Sub TotalSharesHeldSub(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJ6presub_entitycontrol.TextChanged
+    Private Sub TotalSharesHeldSub(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJ6presub_entitycontrol.TextChanged, __n330f727f4b59150983aa6292.TextChanged
         txtsAJ6S_tot.Text = Val(txtsAJ6presub_entitycontrol.Text) + Val(txtsAJ6presub_ownedent.Text) + Val(txtsAJ6presub_investassociate.Text)
     End Sub
 
-    Private Sub TotalSharesHeldSub2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJ6presub_ownedent.TextChanged
+    Private Sub TotalSharesHeldSub2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJ6presub_ownedent.TextChanged, __n91f2c23bfd965fd6fbf8c7b3.TextChanged
         txtsAJ6S_tot.Text = Val(txtsAJ6presub_entitycontrol.Text) + Val(txtsAJ6presub_ownedent.Text) + Val(txtsAJ6presub_investassociate.Text)
     End Sub
 
@@ -43,11 +43,11 @@ Partial Public Class Frm_ShareHolding
     ''' Two-box version: txtsAJpresa6_tot is always recomputed from both txtsAJprevsev and
     ''' txtsAJprevmin_int.
     ''' </summary>
-    Private Sub TotalSharesHeldAs(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJprevsev.TextChanged
+    Private Sub TotalSharesHeldAs(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJprevsev.TextChanged, __na7c8b8d447cd4c99415c906a.TextChanged
         txtsAJpresa6_tot.Text = Val(txtsAJprevsev.Text) + Val(txtsAJprevmin_int.Text)
     End Sub
 
-    Private Sub TotalSharesHeldAs2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJprevmin_int.TextChanged
+    Private Sub TotalSharesHeldAs2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsAJprevmin_int.TextChanged, __n1d862ab0c2c6246bdfa5a7e5.TextChanged
         txtsAJpresa6_tot.Text = Val(txtsAJprevsev.Text) + Val(txtsAJprevmin_int.Text)
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class Frm_ShareHolding
         chkDBSY6AAselcted = False
     End Function
 
-    Private Sub xlSheetCont_ClickEvent(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xlSheetCont.ClickEvent
+    Private Sub xlSheetCont_ClickEvent(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xlSheetCont.ClickEvent, __nbe6554d953b60391e44550af.ClickEvent
         ' Only clicks below the header row and in the option column open the dialog; other cells
         ' do nothing.
         If xlSheetCont.ActiveCell.Row > GenUtil.StrNumValue(DBFigures.FIGURE_HeaderRow) And xlSheetCont.ActiveCell.Column = GenUtil.StrNumValue(DBFigures.FIGURE_OptionCol) Then

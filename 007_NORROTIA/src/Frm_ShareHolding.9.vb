@@ -54,7 +54,7 @@ Partial Class Frm_ShareHolding
     ''' total therefore follows the user character by character instead of waiting for the box to
     ''' lose focus.
     ''' </summary>
-    Private Sub txtGroupA01_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA01.TextChanged
+    Private Sub txtGroupA01_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA01.TextChanged, __n0cbe2530826620a35c083d1e.TextChanged
         ' The sum is rebuilt from all fourteen boxes rather than adjusted by the change in one
         ' box, so deletions and corrections can never leave a stale running figure. Val reads only
         ' the leading number: "" gives 0, "12abc" gives 12, "abc" gives 0 and "1,000" gives 1,
@@ -75,7 +75,7 @@ Partial Class Frm_ShareHolding
     ''' A02 repeats the full fourteen-box sum. The total is the same whichever box fired, so the
     ''' handlers never depend on each other's order.
     ''' </summary>
-    Private Sub txtGroupA02_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA02.TextChanged
+    Private Sub txtGroupA02_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA02.TextChanged, __n2d37035d29adb13da1bc43a5.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                             Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -89,7 +89,7 @@ Partial Class Frm_ShareHolding
     ''' A03 recomputes the whole A column and then calls Updatrow, in the same order as the A01
     ''' handler.
     ''' </summary>
-    Private Sub txtGroupA03_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA03.TextChanged
+    Private Sub txtGroupA03_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA03.TextChanged, __nf038decc242e73ab95e6a7bc.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                             Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -103,7 +103,7 @@ Partial Class Frm_ShareHolding
     ''' A04 uses the same recomputation. A box that holds only spaces counts as 0, because Val skips
     ''' blanks.
     ''' </summary>
-    Private Sub txtGroupA04_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA04.TextChanged
+    Private Sub txtGroupA04_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA04.TextChanged, __nba3f41a0f9a89d07b7bfb26e.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                             Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -117,7 +117,7 @@ Partial Class Frm_ShareHolding
     ''' A05 adds the same fourteen terms. Val returns Double, so values such as "0.25" keep their
     ''' fraction in the total.
     ''' </summary>
-    Private Sub txtGroupA05_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA05.TextChanged
+    Private Sub txtGroupA05_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA05.TextChanged, __nb0dc5c381a7c21a3fa9fdc2b.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
               Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -131,7 +131,7 @@ Partial Class Frm_ShareHolding
     ''' A06 rebuilds the A total. A leading minus is honoured, so "-30" in this box lowers the sum
     ''' by 30.
     ''' </summary>
-    Private Sub txtGroupA06_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA06.TextChanged
+    Private Sub txtGroupA06_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA06.TextChanged, __n556fc67dccaa745d4770d698.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
               Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -144,7 +144,7 @@ Partial Class Frm_ShareHolding
     ''' <summary>
     ''' A07 follows the same sum-then-Updatrow sequence. An entry like "1e3" is read by Val as 1000.
     ''' </summary>
-    Private Sub txtGroupA07_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA07.TextChanged
+    Private Sub txtGroupA07_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA07.TextChanged, __n742ef2bb209e9ea73760a276.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                             Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -158,7 +158,7 @@ Partial Class Frm_ShareHolding
     ''' A08 recomputes all fourteen A boxes. Text after the first non-numeric character, such as a
     ''' trailing "%", is ignored.
     ''' </summary>
-    Private Sub txtGroupA08_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA08.TextChanged
+    Private Sub txtGroupA08_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA08.TextChanged, __ne52a17ac92fe77c8d553d5a4.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                            Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -172,7 +172,7 @@ Partial Class Frm_ShareHolding
     ''' A09 writes the refreshed A total before Updatrow runs, keeping the same ordering rule as the
     ''' other A handlers.
     ''' </summary>
-    Private Sub txtGroupA09_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA09.TextChanged
+    Private Sub txtGroupA09_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA09.TextChanged, __nffd2b38b328fe2e10d03587f.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                             Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -186,7 +186,7 @@ Partial Class Frm_ShareHolding
     ''' A10 sums the full A column again. A value cleared to an empty box contributes 0 rather than
     ''' raising an error.
     ''' </summary>
-    Private Sub txtGroupA10_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA10.TextChanged
+    Private Sub txtGroupA10_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA10.TextChanged, __na8d5dd63fba471ebcb1f3e8f.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                            Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -200,7 +200,7 @@ Partial Class Frm_ShareHolding
     ''' A11 triggers the same recomputation. Val accepts a leading "&amp;H" hex form, so "&amp;H10"
     ''' adds 16.
     ''' </summary>
-    Private Sub txtGroupA11_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA11.TextChanged
+    Private Sub txtGroupA11_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA11.TextChanged, __n421dd6c30feb9149b349ae67.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                            Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _
@@ -213,7 +213,7 @@ Partial Class Frm_ShareHolding
     ''' <summary>
     ''' A12 rebuilds the A total and then calls Updatrow. It leaves txtGroupBTotal untouched.
     ''' </summary>
-    Private Sub txtGroupA12_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA12.TextChanged
+    Private Sub txtGroupA12_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtGroupA12.TextChanged, __n0ce3940bebf2b22a5d2108ec.TextChanged
         txtGroupATotal.Text = Val(txtGroupA01.Text) + _
                                            Val(txtGroupA02.Text) + Val(txtGroupA03.Text) + _
                                            Val(txtGroupA04.Text) + Val(txtGroupA05.Text) + _

@@ -73,7 +73,7 @@ Partial Public Class Frm_genrateMGT7
         Me.Refresh()
     End Sub
 
-    Private Sub ButPhysicalSave_Click(sender As Object, e As EventArgs) Handles ButPhysicalSave.Click
+    Private Sub ButPhysicalSave_Click(sender As Object, e As EventArgs) Handles ButPhysicalSave.Click, __ncde0a477c1bd5d1169068fae.Click
 
         ' Sheet protection is switched off before exporting and is not switched back on
         ' afterwards.
@@ -84,14 +84,14 @@ Partial Public Class Frm_genrateMGT7
 
     End Sub
 
-    Private Sub ButUsbJSave_Click(sender As Object, e As EventArgs) Handles ButUsbJSave.Click
+    Private Sub ButUsbJSave_Click(sender As Object, e As EventArgs) Handles ButUsbJSave.Click, __nbc5959f43bc6e47175374b67.Click
         If AxOWC11_Trustee.ActiveSheet.Protection.Enabled = True Then
             AxOWC11_Trustee.ActiveSheet.Protection.Enabled = False
         End If
         AxOWC11_Trustee.Export()
     End Sub
 
-    Private Sub ButSaveIncentiveScheme_Click(sender As Object, e As EventArgs) Handles ButSaveIncentiveScheme.Click
+    Private Sub ButSaveIncentiveScheme_Click(sender As Object, e As EventArgs) Handles ButSaveIncentiveScheme.Click, __n167fa3bd837a7c1db48f1fdd.Click
         If AxOWC11_Incentive.ActiveSheet.Protection.Enabled = True Then
             AxOWC11_Incentive.ActiveSheet.Protection.Enabled = False
         End If
@@ -168,7 +168,7 @@ Partial Public Class Frm_genrateMGT7
     ''' Gathers the selected rows, asks for confirmation, and hands the collected IDs to
     ''' SubmitDelete.
     ''' </summary>
-    Private Sub CmdDeleteMember_Click(sender As Object, e As EventArgs) Handles CmdDeleteMember.Click
+    Private Sub CmdDeleteMember_Click(sender As Object, e As EventArgs) Handles CmdDeleteMember.Click, __n91f2c23bfd965fd6fbf8c7b3.Click
 
         memberIds = New ArrayList
         selectedRows = New ArrayList
@@ -243,7 +243,7 @@ Partial Public Class Frm_genrateMGT7
         Next
     End Sub
 
-    Private Sub ButSharePhysical_Click(sender As Object, e As EventArgs) Handles ButSharePhysical.Click
+    Private Sub ButSharePhysical_Click(sender As Object, e As EventArgs) Handles ButSharePhysical.Click, __n6cd1a1a840a03e7e590161f9.Click
         If AxOWC11_SharePhy.ActiveSheet.Protection.Enabled = True Then
             AxOWC11_SharePhy.ActiveSheet.Protection.Enabled = False
         End If
@@ -253,7 +253,7 @@ Partial Public Class Frm_genrateMGT7
     ''' <summary>
     ''' Column 1 of rows 16, 32, 36 and 62 shows a fixed help balloon.
     ''' </summary>
-    Private Sub AxOWC11_SharePhy_ClickEvent(sender As Object, e As EventArgs) Handles AxOWC11_SharePhy.ClickEvent
+    Private Sub AxOWC11_SharePhy_ClickEvent(sender As Object, e As EventArgs) Handles AxOWC11_SharePhy.ClickEvent, __n5ea6d85d0fbe5fe428c0ac09.ClickEvent
         If AxOWC11_SharePhy.ActiveCell.Row = 16 And AxOWC11_SharePhy.ActiveCell.Column = 1 Then
             PopupBalloon("Fill total number of shares which members hold in physical less - A to H", AxOWC11_SharePhy, ToolTipIcon.Info, , 18, 1)
         End If
@@ -282,7 +282,7 @@ Partial Public Class Frm_genrateMGT7
         End If
     End Sub
 
-    Private Sub CmdSubmitMember_Click(sender As Object, e As EventArgs) Handles CmdSubmitMember.Click
+    Private Sub CmdSubmitMember_Click(sender As Object, e As EventArgs) Handles CmdSubmitMember.Click, __ncc3b39181a7b3677e834cc35.Click
 
         ' DoEvents lets the wait form paint before SubmitMemberData blocks the UI thread.
         waitForm = New frm_wait
@@ -299,7 +299,7 @@ Partial Public Class Frm_genrateMGT7
     End Sub
 
 
-    Private Sub ButUsbInformation_Click(sender As Object, e As EventArgs) Handles ButUsbInformation.Click
+    Private Sub ButUsbInformation_Click(sender As Object, e As EventArgs) Handles ButUsbInformation.Click, __nbe6554d953b60391e44550af.Click
         Me.Close()
         Me.Hide()
         frm_cubesheetphy_new.OpenDebenturesTransfer()
@@ -309,7 +309,7 @@ Partial Public Class Frm_genrateMGT7
     ''' Submits the report data for PublicVariables.CIN and PublicVariables.ReportPeriod under the
     ''' current segment text.
     ''' </summary>
-    Private Sub CmdSubmitForm_Click(sender As Object, e As EventArgs) Handles CmdSubmitFinancial.Click
+    Private Sub CmdSubmitForm_Click(sender As Object, e As EventArgs) Handles CmdSubmitFinancial.Click, __n8cbe9b40a9caad8751f0d148.Click
 
 
         Try

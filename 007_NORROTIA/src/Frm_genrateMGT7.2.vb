@@ -177,7 +177,7 @@ Partial Public Class Frm_genrateMGT7
     ''' __ndc0e9c3658a1a3ed1ec94274, so it runs again on every mouse click, cell click, edit start
     ''' or data error there.
     ''' </summary>
-    Private Sub eye() Handles __nf0f639189843668f480629df.Click, __ndc0e9c3658a1a3ed1ec94274.EditingControlShowing, __ndc0e9c3658a1a3ed1ec94274.MouseClick, __ndc0e9c3658a1a3ed1ec94274.CellMouseClick, __ndc0e9c3658a1a3ed1ec94274.DataError
+    Private Sub eye() Handles __nf0f639189843668f480629df.Click, __ndc0e9c3658a1a3ed1ec94274.EditingControlShowing, __ndc0e9c3658a1a3ed1ec94274.MouseClick, __ndc0e9c3658a1a3ed1ec94274.CellMouseClick, __ndc0e9c3658a1a3ed1ec94274.DataError, __n0c5490ca2f6d61c2d410e790.Click, __n7991e5727f4e5f4d6d8e679e.ClickEvent
         exx = New SubsidiaryComp_BLL
         ' The business object is used only for this one FillData call and released at once; the
         ' DataSet it returns stays in exy.

@@ -70,7 +70,7 @@ Partial Public Class Frm_genrateMGT7
     Dim g1 As frm_wait
 #Region "Handle Events"
 
-    Private Sub DeletePanalityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePanalityToolStripMenuItem.Click
+    Private Sub DeletePanalityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePanalityToolStripMenuItem.Click, __n2aebe12132ddb192f4a5160f.Click
         If (MessageBox.Show(Constants.MsgConferm, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question)) = vbYes Then
             Try
                 ' An "id" above zero marks a row already saved, so its "prid" is queued in intid;
@@ -96,7 +96,7 @@ Partial Public Class Frm_genrateMGT7
         Me.rowIndexNo1 = e.RowIndex
     End Sub
 
-    Private Sub DeleteMemberToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteMemberToolStripMenuItem.Click
+    Private Sub DeleteMemberToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteMemberToolStripMenuItem.Click, __naa885d1d2fc9879a4af1d726.Click
         If (MessageBox.Show(Constants.MsgConferm, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question)) = vbYes Then
             Try
                 ' Same rule as the penalty delete: only rows with an "id" above zero queue their
@@ -132,7 +132,7 @@ Partial Public Class Frm_genrateMGT7
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click, __nc3cc23dd4a7202e19f344b6a.Click
 
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class Frm_genrateMGT7
     ''' goes to DeleteId only when it is positive, and every row number goes to intDeleteId. For
     ''' example, an active row of 3 with 2 rows selected visits rows 3 and 4.
     ''' </summary>
-    Private Sub DeleteMutipleMemberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMutipleMemberToolStripMenuItem.Click
+    Private Sub DeleteMutipleMemberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMutipleMemberToolStripMenuItem.Click, __n6c166939bbd94a6b63f83d11.Click
         DeleteId = New ArrayList()
         intDeleteId = New ArrayList()
 
@@ -216,7 +216,7 @@ Partial Public Class Frm_genrateMGT7
     ''' the Constants.colpaId column, and rows are collected from the active row for the selection's
     ''' row count.
     ''' </summary>
-    Private Sub DeleteMultiplePanalityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultiPanalityToolStripMenuItem.Click
+    Private Sub DeleteMultiplePanalityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultiPanalityToolStripMenuItem.Click, __n65d0cdc55364cc2d9439ebcf.Click
         panalityDeleteId = New ArrayList()
         intPanalityDeleteId = New ArrayList()
         Dim ab As Integer = Me.spr_detailofpenalty.ActiveCell.Row
@@ -276,7 +276,7 @@ Partial Public Class Frm_genrateMGT7
     ''' Compliance-sheet version of the block selection. It reads ids from the column named by
     ''' Constants.colpaId, the same constant the penalty sheet uses.
     ''' </summary>
-    Private Sub DeleteMultipleDetailcomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultipleDetailcomToolStripMenuItem.Click
+    Private Sub DeleteMultipleDetailcomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultipleDetailcomToolStripMenuItem.Click, __n2d8a2f07b3508ed650e91220.Click
         detailComDeleteId = New ArrayList()
         intdetailComDeleteId = New ArrayList()
         Dim ab As Integer = Me.dg_detailofcomplnc.ActiveCell.Row
@@ -337,7 +337,7 @@ Partial Public Class Frm_genrateMGT7
     ''' The lookup runs only for a trimmed CIN of exactly 21 characters; an empty box and a wrong
     ''' length show different messages.
     ''' </summary>
-    Private Sub cmd_prefill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_prefill.Click
+    Private Sub cmd_prefill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_prefill.Click, __n1d862ab0c2c6246bdfa5a7e5.Click
         If (txtCIN.Text.Trim().Length > 0) Then
             If (txtCIN.Text.Trim().Length = 21) Then
                 GetCompanyPrefill()
@@ -379,7 +379,7 @@ Partial Public Class Frm_genrateMGT7
         End Try
     End Sub
 
-    Private Sub cmd_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Generate.Click
+    Private Sub cmd_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Generate.Click, __n9c85ae29c8bdc4831e0bebe9.Click
         If MessageBox.Show(Constants.MsgForGenerateXml, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             GenerateMGT7Xml()
         End If
@@ -545,7 +545,7 @@ Partial Public Class Frm_genrateMGT7
     ''' Handles both checkboxes. While chk_fromHere is checked, any change to either box clears
     ''' TextBox32 and chk_copy and enables them; otherwise both are disabled.
     ''' </summary>
-    Private Sub chk_fromHere_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_fromHere.CheckedChanged, chk_notFromHere.CheckedChanged
+    Private Sub chk_fromHere_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk_fromHere.CheckedChanged, chk_notFromHere.CheckedChanged, __nba3f41a0f9a89d07b7bfb26e.CheckedChanged
         If (chk_fromHere.Checked = True) Then
             Me.TextBox32.Text = ""
             Me.chk_copy.Checked = False
@@ -563,7 +563,7 @@ Partial Public Class Frm_genrateMGT7
     ''' allowed. The check looks at the current text, not the caret, so a leading 0 can still be
     ''' typed before existing digits.
     ''' </summary>
-    Private Sub TextBox32_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox32.KeyPress
+    Private Sub TextBox32_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox32.KeyPress, __nab34c342b3b99152861b162b.KeyPress
         If (TextBox32.Text.Trim().Length = 0) Then
             If Asc(e.KeyChar) > 48 And Asc(e.KeyChar) < 58 Then
                 e.Handled = False

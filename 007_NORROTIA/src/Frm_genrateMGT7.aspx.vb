@@ -378,7 +378,7 @@ ProcessComleted:
     ''' BeginInvoke queues it without waiting. Any exception, including one passed back through
     ''' Invoke, is swallowed.
     ''' </summary>
-    Private Sub bgwModelSheet_DoWork(ByVal Sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwModelSheet.DoWork
+    Private Sub bgwModelSheet_DoWork(ByVal Sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwModelSheet.DoWork, __n6d2bae4fd9f6892ec95bdbc8.DoWork
 
         Try
             If Me.InvokeRequired Then

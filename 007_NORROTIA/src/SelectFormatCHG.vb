@@ -2,10 +2,11 @@
 ''' Stores the user's layout choice in a public field when Apply is pressed and closes the dialog,
 ''' so the caller reads the field after the dialog closes.
 ''' </summary>
-Public Class SelectFormatCHG
+Public Class SelectFormat
 
 #Region "Variables"
     Public FormOpenType As Integer
+    Public Frm_type As Integer
 #End Region
 
 #Region "Form Events"

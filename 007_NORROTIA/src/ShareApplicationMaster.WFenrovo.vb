@@ -340,7 +340,7 @@ Partial Public Class frm_ShareApplicationMaster
         End If
     End Sub
 #End Region
-    Private Sub txt_Alt_Name_KeyDowne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_AlternateName.KeyDown
+    Private Sub txt_Alt_Name_KeyDowne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_AlternateName.KeyDown, __n951a5261ad98036aba4de65a.KeyDown
 
     End Sub
 

@@ -316,7 +316,7 @@ Partial Public Class frm_FinancialParameNew
     ''' DoWork runs on a worker thread, so InvokeRequired is normally true and Invoke runs
     ''' loadfinancialdata on the UI thread, blocking the worker until it finishes.
     ''' </summary>
-    Private Sub bgw_FinancialParameterNew_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgw_FinancialParameterNew.DoWork
+    Private Sub bgw_FinancialParameterNew_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgw_FinancialParameterNew.DoWork, __nca6c6588fa01171b20074034.DoWork
         If Me.InvokeRequired Then
             Me.Invoke(New MyDelegate1(AddressOf loadfinancialdata))
         Else

@@ -79,7 +79,7 @@ Partial Public Class frm_FinancialParameNew
     ''' Reloads on demand; the DoEvents calls let the wait form paint and close, because FillControl
     ''' runs synchronously on the UI thread.
     ''' </summary>
-    Private Sub btn_Show_Click() Handles btn_Show.Click
+    Private Sub btn_Show_Click() Handles btn_Show.Click, __n3b1b07a15d2ef91320f5ba77.Click
         frm_wait = New frm_wait()
         frm_wait.Show()
         Application.DoEvents()
@@ -201,7 +201,7 @@ Partial Public Class frm_FinancialParameNew
     ''' Performs the same scaling and lookups as CheckDbt, but reads vldsgr. For example, a company
     ''' type of 7 sets vind to 3, so a stored 125.5 becomes 125500.
     ''' </summary>
-    Sub check() Handles btn_check.Click
+    Sub check() Handles btn_check.Click, __n320e5e302b7c4c1bca978524.Click
         If vldsgr.Tables(cls_FnTable.CompanyInfo) IsNot Nothing Then
             If vldsgr.Tables(cls_FnTable.CompanyInfo).Rows.Count > 0 Then
                 ' VB's Or evaluates both operands, so row 11 is read as well as row 0 every time
@@ -312,7 +312,7 @@ Partial Public Class frm_FinancialParameNew
     ''' Clicking btn_close closes the form through this handler; the same method is also attached to
     ''' FormClosing and BackgroundWorker1.DoWork.
     ''' </summary>
-    Private Sub frm_FinancialParameNew_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, btn_close.Click, BackgroundWorker1.DoWork
+    Private Sub frm_FinancialParameNew_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, btn_close.Click, BackgroundWorker1.DoWork, __nf54b6bd467e5893e66a69e5e.Click
         Me.Close()
     End Sub
     ''' <summary>

@@ -213,7 +213,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         Me.mnp.Show(_Message, _Control, System.Windows.Forms.Control.MousePosition.X + addXaXIS, System.Windows.Forms.Control.MousePosition.Y - addyaXIS, 2500)
     End Sub
 
-    Private Sub mpa(sender As Object, e As System.EventArgs) Handles AxWebButton.ClickEvent
+    Private Sub mpa(sender As Object, e As System.EventArgs) Handles AxWebButton.ClickEvent, __nf299791cddd3d6664f667084.ClickEvent
 
     End Sub
 

@@ -106,7 +106,7 @@ Partial Public Class frm_Form8
         Return vResult
     End Function
     Private Sub dgt(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles CMD_CLOSE.Click
+        Handles CMD_CLOSE.Click, __nca358758f6d27e6cf4527293.Click
         Me.Close()
     End Sub
     ''' <summary>
@@ -131,7 +131,7 @@ Partial Public Class frm_Form8
     ''' rbDateStartCurrentFY_1, so these assignments cascade.
     ''' </summary>
     Private Sub dgv(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles rbFixedDuration_1.CheckedChanged, rbAtCall_1.CheckedChanged
+        Handles rbFixedDuration_1.CheckedChanged, rbAtCall_1.CheckedChanged, __n4d7b3ef7300acf70c892d832.CheckedChanged, __n9d1e0e2d9459d06523ad13e2.CheckedChanged
         If rbFixedDuration_1.Checked Then
             txtFixedDuration_1.Enabled = True
             rbDurationEndDate_1.Checked = True
@@ -160,7 +160,7 @@ Partial Public Class frm_Form8
 
     End Sub
     Private Sub dgw(ByVal sender As Object, ByVal e As System.EventArgs) _
-       Handles rbDurationStartDate_1.CheckedChanged, rbDurationEndDate_1.CheckedChanged
+       Handles rbDurationStartDate_1.CheckedChanged, rbDurationEndDate_1.CheckedChanged, __ne8546cc76760ca144478fd5a.CheckedChanged, __n988af319139bfea146ca2abd.CheckedChanged
         If rbDurationStartDate_1.Checked Then
             rbDateStartCurrentFY_1.Checked = True
         End If
@@ -171,7 +171,7 @@ Partial Public Class frm_Form8
     ''' whenever it is disabled.
     ''' </summary>
     Private Sub dgx(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles rbEarmaked_2.CheckedChanged, rbNotEarmaked_2.CheckedChanged
+        Handles rbEarmaked_2.CheckedChanged, rbNotEarmaked_2.CheckedChanged, __n7a53cc5deb60512f3dacacc7.CheckedChanged, __nf9535535516e208e35e9c0e7.CheckedChanged
         If rbEarmaked_2.Checked Then
             txtAdditionalComments_2.Enabled = True
         Else
@@ -181,7 +181,7 @@ Partial Public Class frm_Form8
     End Sub
 
     Private Sub dgy(ByVal sender As Object, ByVal e As System.EventArgs) _
-        Handles rbLoanSecuredAssets_3.CheckedChanged, rbLoanSecured_3.CheckedChanged
+        Handles rbLoanSecuredAssets_3.CheckedChanged, rbLoanSecured_3.CheckedChanged, __n2d88972e9536ba54deed37db.CheckedChanged, __ne707bb0255363ce4af4d59c8.CheckedChanged
         If rbLoanSecuredAssets_3.Checked Then
             ' Unchecking rbLoanSecured_3 raises this handler again, but rbLoanSecuredAssets_3 is
             ' still checked, so the same branch runs once more and the recursion stops.
@@ -209,7 +209,7 @@ Partial Public Class frm_Form8
         End If
     End Sub
 
-    Private Sub dha(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefresh.Click
+    Private Sub dha(ByVal sender As Object, ByVal e As EventArgs) Handles btnRefresh.Click, __nbeead77994cf573341ec17b5.Click
         ' The reload runs only when aapm returns True.
         If aapm() Then dgz()
     End Sub

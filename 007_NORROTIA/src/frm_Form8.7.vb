@@ -43,7 +43,7 @@ Partial Public Class frm_Form8
     ''' rebuilds dg2 from scratch. The Tables indexer gives Nothing for a missing table name, so a
     ''' missing table leaves the grid empty.
     ''' </summary>
-    Private Sub LoadGridBang2() Handles co_kc_1_2_2_1_5_g.TextChanged
+    Private Sub LoadGridBang2() Handles co_kc_1_2_2_1_5_g.TextChanged, __n690ba5b8a42559f61d848e99.TextChanged
         dg2.Rows.Clear()
         Dim rowIndex As Integer = A.j.re(122236)
         If mData.Tables(A.k.sj(372804)) IsNot Nothing Then

@@ -214,7 +214,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' cleared and appended in step, so index n of each describes the same entry, with the
     ''' placeholder at 0 carrying data "0".
     ''' </summary>
-    Private Sub Fill_cmb_ModeDetails() Handles cmbCategoryIndian.SelectedIndexChanged
+    Private Sub Fill_cmb_ModeDetails() Handles cmbCategoryIndian.SelectedIndexChanged, __n8d7f7d4d96368539325e532f.SelectedIndexChanged
         cmbAllotmentList.Items.Clear()
         cmbAllotmentList.ItemData.Clear()
         Dim intBlank As Integer = Me.cmbAllotmentList.Items.Add("--Select--")

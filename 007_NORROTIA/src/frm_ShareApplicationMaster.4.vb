@@ -68,7 +68,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Fires when the country combo's selection changes. It only acts when the index is above the
     ''' constant, so the leading entry never triggers a lookup.
     ''' </summary>
-    Private Sub cmb_SYOZOKU_NISPA_Code_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_SYOZOKUKOKU.SelectedIndexChanged
+    Private Sub cmb_SYOZOKU_NISPA_Code_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_SYOZOKUKOKU.SelectedIndexChanged, __n14016934aaeb3931346dc771.SelectedIndexChanged
         If cmb_SYOZOKUKOKU.SelectedIndex > CNT_INITIAL_VAL_0_INTARGE Then
             ' ItemData1 is read at SelectedIndex minus a constant, so its entries are offset from
             ' the combo items by that amount. An empty value here skips the priority refill.

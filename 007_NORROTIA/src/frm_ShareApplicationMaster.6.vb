@@ -181,7 +181,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Acts only when this button becomes checked, so the unchecking event raised by rdbNomineeNo
     ''' is ignored.
     ''' </summary>
-    Private Sub rdbNomineeYes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbNomineeYes.CheckedChanged
+    Private Sub rdbNomineeYes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbNomineeYes.CheckedChanged, __n70e34c863b2cd26829ca7eaf.CheckedChanged
         If rdbNomineeYes.Checked Then
             txtNomineeName.Enabled = True
             txtNomineeName.BackColor = Color.White
@@ -191,7 +191,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' <summary>
     ''' Choosing No clears the nominee name as well as locking it, so a stale name does not remain.
     ''' </summary>
-    Private Sub rdbNomineeNo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbNomineeNo.CheckedChanged
+    Private Sub rdbNomineeNo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbNomineeNo.CheckedChanged, __nf94d7226f46fe9ddfec9f135.CheckedChanged
         If rdbNomineeNo.Checked Then
             txtNomineeName.Text = ""
             txtNomineeName.Enabled = False
@@ -202,7 +202,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' <summary>
     ''' Mirrors the nominee pair: enabling only, on the event where this button becomes checked.
     ''' </summary>
-    Private Sub rdbGuardianYes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbGuardianYes.CheckedChanged
+    Private Sub rdbGuardianYes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbGuardianYes.CheckedChanged, __n452ba1ddef80246c48be7690.CheckedChanged
         If rdbGuardianYes.Checked Then
             txtGuardianName.Enabled = True
             txtGuardianName.BackColor = Color.White
@@ -212,7 +212,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' <summary>
     ''' Choosing No clears and locks the guardian name.
     ''' </summary>
-    Private Sub rdbGuardianNo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbGuardianNo.CheckedChanged
+    Private Sub rdbGuardianNo_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbGuardianNo.CheckedChanged, __n8f11b05da785e43e713d0377.CheckedChanged
         If rdbGuardianNo.Checked Then
             txtGuardianName.Text = ""
             txtGuardianName.Enabled = False
@@ -274,7 +274,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' ShowLookup with mode 4 runs last, so the lookup ends collapsed whatever the details calls do
     ''' to the text boxes.
     ''' </summary>
-    Private Sub lvwMemberList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwMemberList.DoubleClick
+    Private Sub lvwMemberList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwMemberList.DoubleClick, __nca358758f6d27e6cf4527293.DoubleClick
         If lvwMemberList.SelectedItems.Count > 0 Then
             mintMemberID = CInt(Val(lvwMemberList.SelectedItems(0).SubItems(0).Text))
             ClearMemberDetails()
@@ -288,7 +288,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Enter picks the selected member just as a double-click does. Escape collapses the lookup
     ''' without changing the member details.
     ''' </summary>
-    Private Sub lvwMemberList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwMemberList.KeyDown
+    Private Sub lvwMemberList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwMemberList.KeyDown, __nca358758f6d27e6cf4527293.KeyDown
         If e.KeyCode = Keys.Enter Then
             If lvwMemberList.SelectedItems.Count > 0 Then
                 mintMemberID = CInt(Val(lvwMemberList.SelectedItems(0).SubItems(0).Text))
@@ -306,7 +306,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' <summary>
     ''' Collapses the member lookup without picking a member.
     ''' </summary>
-    Private Sub btnCloseMemberLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCloseMemberLookup.Click
+    Private Sub btnCloseMemberLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCloseMemberLookup.Click, __ne52d9c508c502347344d8c07.Click, __ndc0e9c3658a1a3ed1ec94274.Click
         mintLookupMode = 4
         ShowLookup()
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' <summary>
     ''' Same sort toggling as lvwApplicationList_ColumnClick, but tracked with mintLastMemberColumn.
     ''' </summary>
-    Private Sub lvwMemberList_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwMemberList.ColumnClick
+    Private Sub lvwMemberList_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwMemberList.ColumnClick, __nca358758f6d27e6cf4527293.ColumnClick
         Dim lvwColumnSorter As ListViewColumnSorter
         If lvwMemberList.ListViewItemSorter Is Nothing Then
             lvwColumnSorter = New ListViewColumnSorter
@@ -386,7 +386,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Calls CollapseCompanyLookup directly. It also sets mintLookupMode to 2, so a later
     ''' ShowLookup call repeats the collapse.
     ''' </summary>
-    Private Sub btnCloseCompanyLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCloseCompanyLookup.Click
+    Private Sub btnCloseCompanyLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCloseCompanyLookup.Click, __n34d9ef9208d1b26bc3c7c614.Click
         mintLookupMode = 2
         CollapseCompanyLookup()
     End Sub
@@ -459,7 +459,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' When focus leaves, the field's state is reapplied from the applicant type. Any type other
     ''' than bbb clears and locks it, and index 0 leaves it as it is.
     ''' </summary>
-    Private Sub txtOtherDetails_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOtherDetails.Leave
+    Private Sub txtOtherDetails_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOtherDetails.Leave, __n4e354948009000152409650b.Leave
         If cboApplicantType.SelectedIndex > 0 Then
             If cboApplicantType.ItemData(cboApplicantType.SelectedIndex) = bbb Then
                 txtOtherDetails.Enabled = True
@@ -493,7 +493,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Enter takes the selected row the same way a double-click does, and Escape collapses the
     ''' lookup.
     ''' </summary>
-    Private Sub txtMemberSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMemberSearch.KeyDown
+    Private Sub txtMemberSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMemberSearch.KeyDown, __n67586e98fad27da0b9968bc0.KeyDown
         If rdbExistingMember.Checked Then
             If e.KeyCode = Keys.Enter Then
                 If lvwMemberList.SelectedItems.Count > 0 Then
@@ -605,7 +605,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Index 0 counts as no share type. The ItemData string is converted to an integer ID, and
     ''' share classes come from whatever dsIssuedCapital holds at that moment.
     ''' </summary>
-    Private Sub cboShareType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboShareType.SelectedIndexChanged
+    Private Sub cboShareType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboShareType.SelectedIndexChanged, __n77adfc95029e73b173f60e55.SelectedIndexChanged
         If cboShareType.SelectedIndex > 0 Then
             FillShareClass(CInt(cboShareType.ItemData(cboShareType.SelectedIndex)))
         End If

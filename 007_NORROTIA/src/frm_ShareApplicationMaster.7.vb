@@ -92,26 +92,26 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Chng_Cal_Ptc sets txt_tepc, which fires txt_tepc_TextChanged, so one keystroke here also
     ''' updates the net amount.
     ''' </summary>
-    Private Sub txt_shareunits_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_shareunits.TextChanged
+    Private Sub txt_shareunits_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_shareunits.TextChanged, __nffe679bb831c95b67dc17819.TextChanged
         Chng_Cal_Ptc()
         Chng_Cal_Ppc()
     End Sub
     Private Sub txt_ppc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_ppc.TextChanged
         Chng_Cal_Ptc()
     End Sub
-    Private Sub txt_foec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_foec.TextChanged
+    Private Sub txt_foec_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_foec.TextChanged, __ne8546cc76760ca144478fd5a.TextChanged
         Chng_Cal_Ptc()
     End Sub
-    Private Sub txt_tepc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_tepc.TextChanged
+    Private Sub txt_tepc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_tepc.TextChanged, __n988af319139bfea146ca2abd.TextChanged
         Chng_Cal_Tepc()
     End Sub
-    Private Sub txt_shareoption_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_shareoption.TextChanged
+    Private Sub txt_shareoption_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_shareoption.TextChanged, __n5c6037e17112ad2502ced33a.TextChanged
         Chng_Cal_Tepc()
     End Sub
-    Private Sub txt_netweiltms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_netweiltms.TextChanged
+    Private Sub txt_netweiltms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_netweiltms.TextChanged, __na8b1b4fe0930de4baff9b552.TextChanged
 
     End Sub
-    Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_price.TextChanged
+    Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_price.TextChanged, __n951a5261ad98036aba4de65a.TextChanged
         Dim itm As ListViewItem
 
         Try
@@ -138,7 +138,7 @@ Partial Public Class frm_ShareApplicationMaster
         End Try
 
     End Sub
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_investorid.TextChanged
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_investorid.TextChanged, __n67586e98fad27da0b9968bc0.TextChanged
         Dim itm2 As ListViewItem
 
         Try
@@ -162,7 +162,7 @@ Partial Public Class frm_ShareApplicationMaster
         End Try
 
     End Sub
-    Private Sub ctx_dtl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_sharetype.SelectedIndexChanged
+    Private Sub ctx_dtl(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_sharetype.SelectedIndexChanged, __nb7586d310e5efb1b7d10a917.SelectedIndexChanged
 
     End Sub
 End Class

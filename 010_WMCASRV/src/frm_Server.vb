@@ -33,7 +33,7 @@ Public Class frm_Server
         Dim i, j As Integer
         Dim lvwitem As ListViewItem
         ' Only SystemName elements are read, so any other markup in the list is ignored.
-        xmldoc.LoadXml(mUserList)
+        xmldoc.LoadXml("<SystemList>" & mUserList & "</SystemList>")
         xmlnodelist = xmldoc.GetElementsByTagName("SystemName")
 
         SystemListView.Items.Clear()
@@ -84,7 +84,7 @@ Public Class frm_Server
             Dim blnExist As Boolean
             Dim xmlnodelist As Xml.XmlNodeList
             Dim lvwitem As ListViewItem
-            xmldoc.LoadXml(mUserList)
+            xmldoc.LoadXml("<SystemList>" & mUserList & "</SystemList>")
             xmlnodelist = xmldoc.GetElementsByTagName("SystemName")
 
 

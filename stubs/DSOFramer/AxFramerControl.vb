@@ -65,12 +65,6 @@ Namespace AxDSOFramer
             End Get
         End Property
 
-        Public ReadOnly Property DocumentFullName As String
-            Get
-                Return _file
-            End Get
-        End Property
-
         Public Sub Open(Document As Object, Optional [ReadOnly] As Object = Nothing, Optional ProgId As Object = Nothing,
                         Optional WebUsername As Object = Nothing, Optional WebPassword As Object = Nothing)
             Dim path As String = CStr(Document)

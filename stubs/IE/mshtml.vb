@@ -34,7 +34,6 @@ Namespace mshtml
 
         Public ReadOnly Property all As New IHTMLElementCollection()
         Public Property url As String = "about:blank"
-        Public Property title As String = ""
         Public Property body As New HTMLBody()
 
         Public Function getElementsByName(v As String) As IHTMLElementCollection
@@ -52,12 +51,6 @@ Namespace mshtml
         Public ReadOnly Property images As IHTMLElementCollection
             Get
                 Return getElementsByTagName("img")
-            End Get
-        End Property
-
-        Public ReadOnly Property forms As IHTMLElementCollection
-            Get
-                Return getElementsByTagName("form")
             End Get
         End Property
 
@@ -111,19 +104,7 @@ Namespace mshtml
         Public Property id As String = ""
         Public Property name As String = ""
         Public Property innerText As String = ""
-        Public Property innerHTML As String = ""
         Public Event onclick As EventHandler
-        Private ReadOnly _attributes As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-
-        Public Function getAttribute(strAttributeName As String, Optional lFlags As Integer = 0) As Object
-            Dim v As Object = Nothing
-            _attributes.TryGetValue(strAttributeName, v)
-            Return v
-        End Function
-
-        Public Sub setAttribute(strAttributeName As String, AttributeValue As Object, Optional lFlags As Integer = 1)
-            _attributes(strAttributeName) = AttributeValue
-        End Sub
 
         Public Sub click()
             RaiseEvent onclick(Me, EventArgs.Empty)
@@ -146,7 +127,6 @@ Namespace mshtml
 
     Public Class HTMLAnchorElement
         Inherits HTMLElement
-        Public Property href As String = ""
     End Class
 
     Public Class HTMLButtonElement
@@ -157,8 +137,6 @@ Namespace mshtml
     Public Class HTMLSelectElement
         Inherits HTMLElement
         Public Property value As String = ""
-        Public Property selectedIndex As Integer = -1
-        Public ReadOnly Property options As New IHTMLElementCollection()
     End Class
 
     Public Class HTMLImg

@@ -24,9 +24,6 @@ Namespace WMPLib
         Public Sub [stop]()
             _owner.SetState(WMPPlayState.wmppsStopped)
         End Sub
-        Public Sub pause()
-            _owner.SetState(WMPPlayState.wmppsStopped)
-        End Sub
     End Class
 
 End Namespace
@@ -54,8 +51,7 @@ Namespace AxWMPLib
 
         Public Property fullScreen As Boolean
         Public Property stretchToFit As Boolean
-        Public Property uiMode As String = "full"
-        Public ReadOnly Property playState As WMPLib.WMPPlayState
+        Friend ReadOnly Property playState As WMPLib.WMPPlayState
 
         Public Property URL As String
             Get

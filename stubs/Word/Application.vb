@@ -13,7 +13,6 @@ Namespace Microsoft.Office.Interop.Word
 
         Public Property Visible As Boolean
         Public ReadOnly Property Options As New Options()
-        Public Property DisplayAlerts As Integer
         Public Property ScreenUpdating As Boolean = True
 
         Public ReadOnly Property Documents As Documents
@@ -35,8 +34,9 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        Public Sub Quit(Optional SaveChanges As Object = Nothing, Optional OriginalFormat As Object = Nothing,
-                        Optional RouteDocument As Object = Nothing)
+        ''' <summary>Closes every open document (the parameters are ByRef, as in Word's interop, for C# callers).</summary>
+        Public Sub Quit(Optional ByRef SaveChanges As Object = Nothing, Optional ByRef OriginalFormat As Object = Nothing,
+                        Optional ByRef RouteDocument As Object = Nothing)
             For Each d In Open.ToList()
                 d.Close(SaveChanges)
             Next
@@ -54,44 +54,37 @@ Namespace Microsoft.Office.Interop.Word
         End Sub
     End Class
 
+    Friend Module Args
+        ''' <summary>An optional argument's value, Nothing when it was left out (Nothing or Type.Missing).</summary>
+        Friend Function Given(o As Object) As Object
+            Return If(TypeOf o Is System.Reflection.Missing, Nothing, o)
+        End Function
+    End Module
+
     Public Class Options
         Public Property Overtype As Boolean
     End Class
 
     Public Class Documents
-        Implements IEnumerable
         Private ReadOnly _app As Application
         Friend Sub New(app As Application)
             _app = app
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _app.Open.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(Index As Object) As Document
-            Get
-                If TypeOf Index Is String Then Return _app.Open.First(Function(d) String.Equals(d.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
-                Return _app.Open(CInt(Index) - 1)
-            End Get
-        End Property
-
-        Public Function Open(FileName As Object, Optional ConfirmConversions As Object = Nothing, Optional [ReadOnly] As Object = Nothing,
-                             Optional AddToRecentFiles As Object = Nothing, Optional PasswordDocument As Object = Nothing,
-                             Optional PasswordTemplate As Object = Nothing, Optional Revert As Object = Nothing,
-                             Optional WritePasswordDocument As Object = Nothing, Optional WritePasswordTemplate As Object = Nothing,
-                             Optional Format As Object = Nothing, Optional Encoding As Object = Nothing, Optional Visible As Object = Nothing,
-                             Optional OpenAndRepair As Object = Nothing, Optional DocumentDirection As Object = Nothing,
-                             Optional NoEncodingDialog As Object = Nothing, Optional XMLTransform As Object = Nothing) As Document
+        Public Function Open(ByRef FileName As Object, Optional ByRef ConfirmConversions As Object = Nothing, Optional ByRef [ReadOnly] As Object = Nothing,
+                             Optional ByRef AddToRecentFiles As Object = Nothing, Optional ByRef PasswordDocument As Object = Nothing,
+                             Optional ByRef PasswordTemplate As Object = Nothing, Optional ByRef Revert As Object = Nothing,
+                             Optional ByRef WritePasswordDocument As Object = Nothing, Optional ByRef WritePasswordTemplate As Object = Nothing,
+                             Optional ByRef Format As Object = Nothing, Optional ByRef Encoding As Object = Nothing, Optional ByRef Visible As Object = Nothing,
+                             Optional ByRef OpenAndRepair As Object = Nothing, Optional ByRef DocumentDirection As Object = Nothing,
+                             Optional ByRef NoEncodingDialog As Object = Nothing, Optional ByRef XMLTransform As Object = Nothing) As Document
             Return _app.Adopt(Document.Load(_app, CStr(FileName)))
         End Function
 
         ''' <summary>A new document, empty or holding a copy of the template file's text and bookmarks.</summary>
         Public Function Add(Optional Template As Object = Nothing, Optional NewTemplate As Object = Nothing,
                             Optional DocumentType As Object = Nothing, Optional Visible As Object = Nothing) As Document
-            If Template Is Nothing OrElse CStr(Template) = "" Then Return _app.Adopt(New Document(_app))
+            If Given(Template) Is Nothing OrElse CStr(Template) = "" Then Return _app.Adopt(New Document(_app))
             Dim doc As Document = Document.Load(_app, CStr(Template))
             Dim copy As New Document(_app)
             copy.Buffer.Append(doc.Buffer.ToString())
@@ -101,9 +94,6 @@ Namespace Microsoft.Office.Interop.Word
             Return _app.Adopt(copy)
         End Function
 
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _app.Open.ToList().GetEnumerator()
-        End Function
     End Class
 
 End Namespace

@@ -33,7 +33,7 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        Public Property Saved As Boolean = True
+        Friend Saved As Boolean = True
 
         ''' <summary>Set by the control that shows the document (the DSOFramer stand-in): screen point to text position.</summary>
         Friend PointToPosition As Func(Of Integer, Integer, Integer)
@@ -84,8 +84,8 @@ Namespace Microsoft.Office.Interop.Word
         End Property
 
         Public Function Range(Optional Start As Object = Nothing, Optional [End] As Object = Nothing) As Range
-            Dim s As Integer = If(Start Is Nothing, 0, CInt(Start))
-            Dim e As Integer = If([End] Is Nothing, Buffer.Length, CInt([End]))
+            Dim s As Integer = If(Given(Start) Is Nothing, 0, CInt(Start))
+            Dim e As Integer = If(Given([End]) Is Nothing, Buffer.Length, CInt([End]))
             Return New Range(Me, s, e)
         End Function
 
@@ -104,18 +104,6 @@ Namespace Microsoft.Office.Interop.Word
         Public ReadOnly Property Sections As Sections
             Get
                 Return New Sections(Me)
-            End Get
-        End Property
-
-        Public ReadOnly Property Paragraphs As Paragraphs
-            Get
-                Return Content.Paragraphs
-            End Get
-        End Property
-
-        Public ReadOnly Property Tables As Tables
-            Get
-                Return Content.Tables
             End Get
         End Property
 
@@ -144,13 +132,14 @@ Namespace Microsoft.Office.Interop.Word
                           Optional SaveAsAOCELetter As Object = Nothing, Optional Encoding As Object = Nothing,
                           Optional InsertLineBreaks As Object = Nothing, Optional AllowSubstitutions As Object = Nothing,
                           Optional LineEnding As Object = Nothing, Optional AddBiDiMarks As Object = Nothing)
-            If FileName IsNot Nothing Then _fullName = System.IO.Path.GetFullPath(CStr(FileName))
+            If Given(FileName) IsNot Nothing Then _fullName = System.IO.Path.GetFullPath(CStr(FileName))
             Save()
         End Sub
 
-        Public Sub Close(Optional SaveChanges As Object = Nothing, Optional OriginalFormat As Object = Nothing,
-                         Optional RouteDocument As Object = Nothing)
-            If SaveChanges IsNot Nothing AndAlso CInt(SaveChanges) = -1 AndAlso _fullName <> "" Then Save()
+        ''' <summary>Closes the document, saving it first for wdSaveChanges (ByRef parameters, as in Word's interop, for C# callers).</summary>
+        Public Sub Close(Optional ByRef SaveChanges As Object = Nothing, Optional ByRef OriginalFormat As Object = Nothing,
+                         Optional ByRef RouteDocument As Object = Nothing)
+            If Given(SaveChanges) IsNot Nothing AndAlso CInt(SaveChanges) = WdSaveOptions.wdSaveChanges AndAlso _fullName <> "" Then Save()
             _app.Forget(Me)
         End Sub
 
@@ -164,7 +153,7 @@ Namespace Microsoft.Office.Interop.Word
                                        Optional IncludeDocProps As Boolean = False, Optional KeepIRM As Boolean = True,
                                        Optional CreateBookmarks As WdExportCreateBookmarks = WdExportCreateBookmarks.wdExportCreateNoBookmarks,
                                        Optional DocStructureTags As Boolean = True, Optional BitmapMissingFonts As Boolean = True,
-                                       Optional UseISO19005_1 As Boolean = False, Optional FixedFormatExtClassPtr As Object = Nothing)
+                                       Optional UseISO19005_1 As Boolean = False, Optional ByRef FixedFormatExtClassPtr As Object = Nothing)
             If ExportFormat <> WdExportFormat.wdExportFormatPDF Then Throw New NotSupportedException("Only PDF export is available here.")
             PdfText.Write(OutputFileName, Buffer.ToString())
         End Sub

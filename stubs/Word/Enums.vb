@@ -39,6 +39,12 @@ Namespace Microsoft.Office.Interop.Word
         wdWhite = 8
     End Enum
 
+    Public Enum WdSaveOptions
+        wdPromptToSaveChanges = -2
+        wdSaveChanges = -1
+        wdDoNotSaveChanges = 0
+    End Enum
+
     Public Enum WdExportFormat
         wdExportFormatPDF = 17
         wdExportFormatXPS = 18

@@ -71,14 +71,45 @@ Namespace Microsoft.Office.Interop.Word
 
         Public Property HighlightColorIndex As WdColorIndex = WdColorIndex.wdAuto
 
-        ''' <summary>Copies the range's text to this program's own clipboard (there is no Word here).</summary>
+        ''' <summary>Copies the range's text to the clipboard (and to this program's own copy, where there is no clipboard).</summary>
         Public Sub Copy()
             Application.Clip = Text
+            Try
+                System.Windows.Forms.Clipboard.SetText(If(Text = "", " ", Text))
+            Catch ex As Exception
+            End Try
         End Sub
 
+        ''' <summary>Replaces the range by the clipboard's text; HTML on the clipboard is pasted as its text.</summary>
         Public Sub Paste()
-            Text = If(Application.Clip, "")
+            Dim pasted As String = Application.Clip
+            Try
+                If System.Windows.Forms.Clipboard.ContainsText(System.Windows.Forms.TextDataFormat.Html) Then
+                    pasted = HtmlText(System.Windows.Forms.Clipboard.GetText(System.Windows.Forms.TextDataFormat.Html))
+                ElseIf System.Windows.Forms.Clipboard.ContainsText() Then
+                    pasted = System.Windows.Forms.Clipboard.GetText()
+                End If
+            Catch ex As Exception
+            End Try
+            Text = If(pasted, "").Replace(vbCrLf, vbCr).Replace(vbLf, vbCr)
         End Sub
+
+        ''' <summary>The text of an HTML clipboard fragment: block ends become paragraph marks, cells tabs.</summary>
+        Private Shared Function HtmlText(html As String) As String
+            Dim i As Integer = html.IndexOf("<!--StartFragment-->", StringComparison.OrdinalIgnoreCase)
+            Dim j As Integer = html.IndexOf("<!--EndFragment-->", StringComparison.OrdinalIgnoreCase)
+            If i >= 0 AndAlso j > i Then
+                html = html.Substring(i + 20, j - i - 20)
+            ElseIf html.IndexOf("<", StringComparison.Ordinal) > 0 Then
+                html = html.Substring(html.IndexOf("<", StringComparison.Ordinal))
+            End If
+            html = Regex.Replace(html, "<(head|style|script)[^>]*>.*?</\1>", "", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            html = Regex.Replace(html, "\s+", " ")
+            html = Regex.Replace(html, "<br[^>]*>|</(p|div|tr|h[1-6]|li|table)>", vbCr, RegexOptions.IgnoreCase)
+            html = Regex.Replace(html, "</t[dh]>", vbTab, RegexOptions.IgnoreCase)
+            html = Regex.Replace(html, "<[^>]*>", "")
+            Return System.Net.WebUtility.HtmlDecode(html)
+        End Function
 
         Public ReadOnly Property Find As Find
             Get
@@ -98,19 +129,6 @@ Namespace Microsoft.Office.Interop.Word
             Doc.Application.Current = Doc
         End Sub
 
-        Public Sub InsertAfter(Text As String)
-            Dim s As Integer = StartPos
-            Doc.Replace(EndPos, EndPos, Text)
-            StartPos = s
-            EndPos = EndPos + 0
-        End Sub
-
-        Public Sub InsertBefore(Text As String)
-            Dim e As Integer = EndPos
-            Doc.Replace(StartPos, StartPos, Text)
-            StartPos = StartPos - If(Text, "").Length
-        End Sub
-
         ''' <summary>Inserts another document's text (as Word does) at the start of the range.</summary>
         Public Sub InsertFile(FileName As String, Optional Range As Object = Nothing, Optional ConfirmConversions As Object = Nothing,
                               Optional Link As Object = Nothing, Optional Attachment As Object = Nothing)
@@ -124,12 +142,6 @@ Namespace Microsoft.Office.Interop.Word
             StartPos = at
             EndPos = at + other.Buffer.Length
         End Sub
-
-        Public ReadOnly Property Paragraphs As Paragraphs
-            Get
-                Return New Paragraphs(Pieces(Function(t, i) t(i) = ChrW(13) OrElse t(i) = ChrW(7)))
-            End Get
-        End Property
 
         Public ReadOnly Property Sentences As Ranges
             Get
@@ -218,18 +230,14 @@ Namespace Microsoft.Office.Interop.Word
             EndPos = StartPos
         End Sub
 
-        Public Sub TypeParagraph()
-            TypeText(vbCr)
-        End Sub
-
         ''' <summary>Moves the selection to a bookmark, or to the first or last line of the document.</summary>
         Public Function [GoTo](Optional What As Object = Nothing, Optional Which As Object = Nothing,
                                Optional Count As Object = Nothing, Optional Name As Object = Nothing) As Range
-            Dim what1 As Integer = If(What Is Nothing, CInt(WdGoToItem.wdGoToPage), CInt(What))
+            Dim what1 As Integer = If(Given(What) Is Nothing, CInt(WdGoToItem.wdGoToPage), CInt(What))
             If what1 = WdGoToItem.wdGoToBookmark Then
                 Dim b As Bookmark = Doc.Bookmarks.Item(CStr(Name))
                 StartPos = b.StartPos : EndPos = b.EndPos
-            ElseIf Which IsNot Nothing AndAlso CInt(Which) = WdGoToDirection.wdGoToLast Then
+            ElseIf Given(Which) IsNot Nothing AndAlso CInt(Which) = WdGoToDirection.wdGoToLast Then
                 Dim t As String = Doc.Buffer.ToString().TrimEnd(ChrW(13))
                 StartPos = t.LastIndexOf(ChrW(13)) + 1 : EndPos = StartPos
             Else
@@ -242,7 +250,7 @@ Namespace Microsoft.Office.Interop.Word
         Public Sub InsertRowsBelow(Optional NumRows As Object = Nothing)
             Dim sel As Rows = Rows
             If sel.Count = 0 Then Throw New InvalidOperationException("The selection is not in a table.")
-            Dim n As Integer = If(NumRows Is Nothing, sel.Count, CInt(NumRows))
+            Dim n As Integer = If(Given(NumRows) Is Nothing, sel.Count, CInt(NumRows))
             Dim last As Row = sel.Item(sel.Count)
             Dim blank As String = String.Concat(Enumerable.Repeat(ChrW(13) & ChrW(7), last.CellList.Count)) & ChrW(7)
             Doc.Replace(last.End, last.End, String.Concat(Enumerable.Repeat(blank, n)))
@@ -253,10 +261,6 @@ Namespace Microsoft.Office.Interop.Word
         Public Property ColorIndex As WdColorIndex = WdColorIndex.wdAuto
         Public Property Color As Integer
         Public Property Size As Single = 12
-        Public Property Name As String = "Times New Roman"
-        Public Property Bold As Integer
-        Public Property Italic As Integer
-        Public Property Underline As Integer
     End Class
 
     ''' <summary>Word's Find: searches the range's text; a hit moves the range onto it.</summary>
@@ -266,10 +270,6 @@ Namespace Microsoft.Office.Interop.Word
             _rng = rng
         End Sub
         Public Property Text As String = ""
-        Public Property Forward As Boolean = True
-        Public Property MatchCase As Boolean
-        Public Property MatchWholeWord As Boolean
-        Public Property Wrap As Integer
         Public ReadOnly Property Replacement As New Replacement()
         Public Sub ClearFormatting()
         End Sub
@@ -280,15 +280,15 @@ Namespace Microsoft.Office.Interop.Word
                                 Optional Forward As Object = Nothing, Optional Wrap As Object = Nothing,
                                 Optional Format As Object = Nothing, Optional ReplaceWith As Object = Nothing,
                                 Optional Replace As Object = Nothing) As Boolean
-            Dim what As String = If(FindText Is Nothing, Text, CStr(FindText))
+            Dim what As String = If(Given(FindText) Is Nothing, Text, CStr(FindText))
             If String.IsNullOrEmpty(what) Then Return False
-            Dim cs As Boolean = If(MatchCase Is Nothing, Me.MatchCase, CBool(MatchCase))
-            Dim whole As Boolean = If(MatchWholeWord Is Nothing, Me.MatchWholeWord, CBool(MatchWholeWord))
+            Dim cs As Boolean = If(Given(MatchCase) Is Nothing, False, CBool(MatchCase))
+            Dim whole As Boolean = If(Given(MatchWholeWord) Is Nothing, False, CBool(MatchWholeWord))
             Dim pattern As String = Regex.Escape(what)
             If whole Then pattern = "\b" & pattern & "\b"
             Dim rx As New Regex(pattern, If(cs, RegexOptions.None, RegexOptions.IgnoreCase))
-            Dim withText As String = If(ReplaceWith Is Nothing, Replacement.Text, CStr(ReplaceWith))
-            Dim mode As Integer = If(Replace Is Nothing, 0, CInt(Replace))
+            Dim withText As String = If(Given(ReplaceWith) Is Nothing, Replacement.Text, CStr(ReplaceWith))
+            Dim mode As Integer = If(Given(Replace) Is Nothing, 0, CInt(Replace))
             ' A collapsed range searches on to the end of the document, as Word does.
             Dim limit As Integer = If(_rng.EndPos > _rng.StartPos, _rng.EndPos, _rng.Doc.Buffer.Length)
             Dim from As Integer = _rng.StartPos
@@ -346,13 +346,6 @@ Namespace Microsoft.Office.Interop.Word
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return List.GetEnumerator()
         End Function
-    End Class
-
-    Public Class Paragraphs
-        Inherits Ranges
-        Friend Sub New(list As List(Of Range))
-            MyBase.New(list)
-        End Sub
     End Class
 
 End Namespace

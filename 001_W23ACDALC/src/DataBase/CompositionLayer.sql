@@ -352,7 +352,17 @@ CREATE TABLE [Autofill] (
 CREATE TABLE [Board_Board] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [IsActive] TEXT COLLATE NOCASE,
-  [MasterId] INT DEFAULT 0
+  [MasterId] INT DEFAULT 0,
+  [AGM_Date] DATETIME,
+  [SubBoardId] INT DEFAULT 0,
+  [srno] INT DEFAULT 0
+);
+
+CREATE TABLE [Board_Director] (
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [AGM_Date] DATETIME,
+  [ActiveOnUpToDate] INT DEFAULT 0,
+  [srno] INT DEFAULT 0
 );
 
 CREATE TABLE [Board_Master] (

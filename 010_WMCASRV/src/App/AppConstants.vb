@@ -8,7 +8,7 @@ Namespace Global.App.Buffers
     Public Module AppConstants
         ' Layout of an unpacked backup, relative to the program folder. A backup (.cda) is a zip of
         ' Organisation.mdb (a copy of the company database), Assessee.xml (one row per company:
-        ' ID and CompanyID) and, per company, its own <id>.mdb when it has one.
+        ' ID and CompanyID) and, per company, its database as <id>.mdb.
         Public Const CURRENT_PATH As String = "\backup"
         Public Const DATA_BACKUP As String = "\backup\Organisation.mdb"
         Public Const TEMP_DATA_BACKUP As String = "\backup\Organisation.mdb"

@@ -13,14 +13,15 @@ Namespace Global.App.Buffers
         ''' <summary>
         ''' Writes the chosen companies into one .cda file (a zip): Organisation.mdb, a copy of the
         ''' company database; Assessee.xml, one row (ID, CompanyID) per company; and each
-        ''' company's own &lt;id&gt;.mdb when there is one beside the exe. ".cda" is added to a name
+        ''' company's database as &lt;id&gt;.mdb (its own file beside the exe, else the main database that
+        ''' holds its data), which the restore copies back. ".cda" is added to a name
         ''' without it. Returns False when nothing could be written.
         ''' </summary>
         Public Shared Function BackupFinancialYear(ByVal fileName As String, ByVal clients As List(Of WMCASRV.ClientBackup)) As Boolean
             If String.IsNullOrEmpty(fileName) OrElse clients Is Nothing OrElse clients.Count = 0 Then Return False
             If Not fileName.EndsWith(".cda", StringComparison.OrdinalIgnoreCase) Then fileName &= ".cda"
             Dim startup As String = System.Windows.Forms.Application.StartupPath
-            Dim staging As String = Path.Combine(startup, "BackupTemp")
+            Dim staging As String = Path.Combine(Path.GetTempPath(), "WMCASRV-backup-" & Guid.NewGuid().ToString("N"))
             Try
                 If Directory.Exists(staging) Then Directory.Delete(staging, True)
                 Directory.CreateDirectory(staging)
@@ -32,10 +33,10 @@ Namespace Global.App.Buffers
                 dt.Columns.Add(KEY_SELECT_CASE_3, GetType(Integer))
                 For Each client As WMCASRV.ClientBackup In clients
                     dt.Rows.Add(client.CompId, client.CompId)
+                    ' The company's own database file; where it has none, its data is in the main database.
                     Dim companyDb As String = startup & COMPANY_DATABACE_PATCH & client.CompId & COMPANY_BACKUP_DATABACE_NAME
-                    If File.Exists(companyDb) Then
-                        File.Copy(companyDb, Path.Combine(staging, client.CompId & COMPANY_BACKUP_DATABACE_NAME), True)
-                    End If
+                    If Not File.Exists(companyDb) Then companyDb = W23ACDALC.DatabaseSetup.DBPath
+                    File.Copy(companyDb, Path.Combine(staging, client.CompId & COMPANY_BACKUP_DATABACE_NAME), True)
                 Next
                 ds.WriteXml(Path.Combine(staging, Path.GetFileName(DATA_ASSESSEE)), XmlWriteMode.WriteSchema)
 

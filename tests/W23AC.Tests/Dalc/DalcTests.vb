@@ -1,0 +1,171 @@
+Imports System.IO
+Imports Brasatia.Web
+Imports W23ACDALC
+Imports W23ACEntity
+Imports Xunit
+
+Namespace Dalc
+    ''' <summary>
+    ''' The data layer as the program joins it: GetRemotClassObject -> a DALC -> BaseDALC -> ConClass,
+    ''' each test on a fresh company database made from the shipped CompositionLayer.sql in a temp
+    ''' DataBase folder that DatabaseSetup.DBPath points at.
+    ''' </summary>
+    Public Class DalcTests
+        Implements IDisposable
+
+        Private Const CompId As Integer = 1
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private ReadOnly m_Remote As New GetRemotClassObject
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "DalcTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            BrasatiaException.BrasatiaException.getObject().DatabaseError = ""
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            DatabaseSetup.DBPath = m_OldPath
+            Try
+                Directory.Delete(m_Folder, True)
+            Catch
+            End Try
+        End Sub
+
+        Private Shared Function Wrap(ParamArray rows() As EntityBaseNew) As List(Of EntityPChild)
+            Dim list As New List(Of EntityPChild)
+            For Each row As EntityBaseNew In rows
+                list.Add(New EntityPChild With {.Parents = row})
+            Next
+            Return list
+        End Function
+
+        Private Function Save(ByVal row As EntityBaseNew, ByVal webex As BrasatiaException.BrasatiaException) As Boolean
+            Return m_Remote.ShareIncreaseDecrease_DALC_Insert(Wrap(row), webex, CompId)
+        End Function
+
+        Private Function ReadRows() As DataTable
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim ds As DataSet = m_Remote.ShareIncreaseDecrease_DALC_GetDataList(CompId, webex)
+            Assert.Equal(Const23Ac.SUCCESS_UPDATE, webex.Message)
+            Return ds.Tables("ShareIncreaseDecrease")
+        End Function
+
+        Private Shared Function NewRow(ByVal masterId As Long, ByVal value As Double, ByVal note As String) As ShareIncreaseDecrease
+            Return New ShareIncreaseDecrease With {.AuthcapialMasterId = masterId, .ShareValChangeType = 1,
+                .MeetingDate = 20200415, .IncreaseOrDecreaseVal = value, .FlagC1 = note, .FlagC2 = "kept"}
+        End Function
+
+        <Fact>
+        Public Sub InsertedEntityIsReadBackWithGetData()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(Save(NewRow(7, 2500.5, "Resolution 12"), webex))
+            Assert.Equal(Const23Ac.SUCCESS_SAVE, webex.Message)
+            Assert.True(webex.InsertedId > 0)
+
+            Dim table As DataTable = ReadRows()
+            Assert.Equal(1, table.Rows.Count)
+            Dim row As DataRow = table.Rows(0)
+            Assert.Equal(webex.InsertedId, CLng(row("Id")))
+            Assert.Equal(7, CInt(row("AuthcapialMasterId")))
+            Assert.Equal(20200415, CInt(row("MeetingDate")))
+            Assert.Equal(2500.5, CDbl(row("IncreaseOrDecreaseVal")))
+            Assert.Equal("Resolution 12", CStr(row("FlagC1")))
+        End Sub
+
+        <Fact>
+        Public Sub SavingWithAnIdUpdatesThatRowAndKeepsFieldsLeftEmpty()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(Save(NewRow(7, 100, "first"), webex))
+            Dim id As Long = webex.InsertedId
+
+            Dim changed As ShareIncreaseDecrease = NewRow(7, -40, "O'Brien's change")
+            changed.Id = id
+            changed.FlagC2 = Nothing
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(Save(changed, webex))
+            Assert.Equal(Const23Ac.SUCCESS_SAVE, webex.Message)
+            Assert.Equal(id, webex.InsertedId)
+
+            Dim table As DataTable = ReadRows()
+            Assert.Equal(1, table.Rows.Count)
+            Assert.Equal(-40.0, CDbl(table.Rows(0)("IncreaseOrDecreaseVal")))
+            Assert.Equal("O'Brien's change", CStr(table.Rows(0)("FlagC1")))
+            Assert.Equal("kept", CStr(table.Rows(0)("FlagC2")))
+        End Sub
+
+        <Fact>
+        Public Sub DeleteRowOneMarksTheRowAndTwoRemovesIt()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(Save(NewRow(1, 10, "marked"), webex))
+            Dim markedId As Long = webex.InsertedId
+            Assert.True(Save(NewRow(2, 20, "purged"), webex))
+            Dim purgedId As Long = webex.InsertedId
+
+            ' As frm_ChangeinAuthorisedCapital deletes: only Id and DeleteRow set.
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(Save(New ShareIncreaseDecrease With {.Id = markedId, .DeleteRow = 1}, webex))
+            Assert.True(Save(New ShareIncreaseDecrease With {.Id = purgedId, .DeleteRow = 2}, webex))
+
+            Dim table As DataTable = ReadRows()
+            Assert.Equal(1, table.Rows.Count)
+            Assert.Equal(markedId, CLng(table.Rows(0)("Id")))
+            Assert.Equal(-1, CInt(table.Rows(0)("DelFlag")))
+            Assert.Equal("marked", CStr(table.Rows(0)("FlagC1")))
+
+            ' BaseDALC.Delete with the program's own Access text.
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New ShareIncreaseDecrease_DALC(CompId).Delete("DELETE * FROM ShareIncreaseDecrease WHERE DelFlag=-1", webex))
+            Assert.Equal(Const23Ac.SUCCESS_UPDATE, webex.Message)
+            Assert.Equal(0, ReadRows().Rows.Count)
+        End Sub
+
+        <Fact>
+        Public Sub BoardYearQueryKeepsOnlyMeetingsInsideTheFinancialYear()
+            ' Rows written with Access #m/d/yyyy# literals; BaseDALC.Delete runs any statement text.
+            For Each values As String In {"#3/31/2020#, False, 1", "#4/1/2020#, False, 2", "#12/15/2020#, False, 3",
+                                          "#3/31/2021#, False, 4", "#6/1/2020#, True, 5", "#4/1/2021#, False, 6"}
+                Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+                Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into BoardMaster (AGM_Date, IsNewEntry, srno) Values (" & values & ")", webex))
+                Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into Board_Board (AGM_Date, IsActive, srno) Values (" & values.Replace("False", "True") & ")", webex))
+            Next
+
+            Dim ds As DataSet = CType(m_Remote.GetRecordBoard(CompId, 2020), DataSet)
+            Dim srnos = ds.Tables("BoardMaster").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("srno"))).ToArray()
+            Assert.Equal({2, 3, 4}, srnos)
+            srnos = ds.Tables("Board_Board").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("srno"))).ToArray()
+            Assert.Equal({2, 3, 4, 5}, srnos)
+            Assert.Equal(0, ds.Tables("Board_Director").Rows.Count)
+
+            ds = CType(m_Remote.GetRecordBoardNew(CompId, 2020), DataSet)
+            srnos = ds.Tables("BoardMaster").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("srno"))).ToArray()
+            Assert.Equal({5}, srnos)
+        End Sub
+
+        ''' <summary>A row of a table that the company database does not hold.</summary>
+        Private Class RowOfMissingTable
+            Inherits ShareIncreaseDecrease
+            Public Overrides Function GetTableName() As String
+                Return "ShareIncreaseDecrease_Gone"
+            End Function
+        End Class
+
+        <Fact>
+        Public Sub FailingStatementEndsInDatabaseErrorAndRollsBackTheBatch()
+            ' The caller hands down the shared holder, which ConClass writes the database text to.
+            Dim webex = BrasatiaException.BrasatiaException.getObject()
+            webex.Message = ""
+            Dim batch As List(Of EntityPChild) = Wrap(NewRow(3, 30, "first of batch"), New RowOfMissingTable())
+
+            Assert.False(m_Remote.ShareIncreaseDecrease_DALC_Insert(batch, webex, CompId))
+            Assert.Equal(Const23Ac.ERR_DATABASE, webex.Message)
+            Assert.Equal(0L, webex.InsertedId)
+            Assert.Contains("ShareIncreaseDecrease_Gone", webex.DatabaseError)
+            Assert.Equal(0, ReadRows().Rows.Count)
+        End Sub
+    End Class
+End Namespace
