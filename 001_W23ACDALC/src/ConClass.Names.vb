@@ -7,3 +7,29 @@ Partial Public Class ConClass
     Public Const Form7TblNameCHG4 As String = "Form17_2"
     Public Const Form7TabColNameCHG4 As String = "Form17_2"
 End Class
+
+Partial Public Class ConClass
+    ''' <summary>
+    ''' The DALC hands GetDataSet shortened query texts beside the name of the table to fill: ""
+    ''' or "*" (all of that table), a clause starting with WHERE or ORDER BY (on that table), a
+    ''' table name followed by a clause ("CompanyList where id = 5"), a select list with its FROM
+    ''' ("x.*, y from T ...") or one table's columns ("T.*"). Each is completed to a full SELECT
+    ''' here; a full statement or a bare table name goes on unchanged.
+    ''' </summary>
+    Friend Shared Function CompleteQuery(ByVal Query As Object, ByVal TableName As Object) As String
+        Dim q As String = If(Query Is Nothing, "", CStr(Query)).Trim
+        Dim t As String = If(TableName Is Nothing, "", CStr(TableName)).Trim
+        Dim lower As String = q.ToLowerInvariant
+        If q = "" OrElse q = "*" Then Return "SELECT * FROM " & t
+        For Each verb As String In New String() {"select ", "select" & vbTab, "insert ", "update ", "delete ", "transform ", "("}
+            If lower.StartsWith(verb) Then Return q
+        Next
+        If lower.StartsWith("where ") OrElse lower.StartsWith("order by ") Then Return "SELECT * FROM " & t & " " & q
+        Dim firstWord As String = lower.Split(New Char() {" "c, vbTab(0)}, 2)(0)
+        Dim rest As String = If(q.Length > firstWord.Length, lower.Substring(firstWord.Length).TrimStart, "")
+        If rest.StartsWith("where ") OrElse rest.StartsWith("order by ") Then Return "SELECT * FROM " & q
+        If lower.Contains(" from ") Then Return "SELECT " & q
+        If q.EndsWith(".*") AndAlso Not q.Contains(",") Then Return "SELECT " & q & " FROM " & q.Substring(0, q.Length - 2)
+        Return q
+    End Function
+End Class

@@ -410,7 +410,7 @@ Partial Public Class ConClass
                 ' which is caught below, and the tables already filled remain. Repeating a name
                 ' appends rows to one table.
                 For i As Int16 = 0 To Querylist.Count - 1
-                    da.SelectCommand.CommandText = Querylist(i)
+                    da.SelectCommand.CommandText = CompleteQuery(Querylist(i), QueryTableName(i))
                     Dim cnt As Integer = da.Fill(ds, QueryTableName(i))
                 Next
             Catch ex As Exception
@@ -441,7 +441,7 @@ Partial Public Class ConClass
                 ' This pairs queries and table names by index exactly as the ArrayList overload
                 ' does, using typed lists.
                 For i As Int16 = 0 To Querylist.Count - 1
-                    da.SelectCommand.CommandText = Querylist(i)
+                    da.SelectCommand.CommandText = CompleteQuery(Querylist(i), QueryTableName(i))
                     Dim cnt As Integer = da.Fill(ds, QueryTableName(i))
                 Next
             Catch ex As Exception
@@ -473,7 +473,7 @@ Partial Public Class ConClass
                 ' dictionary's enumeration order decides the fill order. The adapter keeps the
                 ' command's parameters, so every query sees the same parameter values.
                 For Each value As String In lstQuery.Keys
-                    da.SelectCommand.CommandText = lstQuery(value)
+                    da.SelectCommand.CommandText = CompleteQuery(lstQuery(value), value)
                     Dim i As Integer = da.Fill(ds, value)
                 Next
             Catch ex As Exception

@@ -143,6 +143,7 @@ Namespace AxDSOFramer
                 Return
             End If
             _view.Text = wd.Content.Text.Replace(ChrW(13), ChrW(10)).Replace(ChrW(11), ChrW(10)).Replace(ChrW(7), " "c)
+            _view.Select(0, 0)
         End Sub
 
         Private Shared Function IsWorkbook(path As String, progId As Object) As Boolean

@@ -246,8 +246,8 @@ Namespace Microsoft.Office.Interop.Word
     End Module
 
     ''' <summary>A minimal PDF writer: the text in Courier, 60 lines a page.</summary>
-    Friend Module PdfText
-        Friend Sub Write(fileName As String, text As String)
+    Public Module PdfText
+        Public Sub Write(fileName As String, text As String)
             Dim lines As New List(Of String)
             For Each para In text.Replace(ChrW(7), "").Split(ChrW(13), ChrW(11), ChrW(10))
                 Dim p As String = para

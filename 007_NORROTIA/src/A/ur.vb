@@ -56,7 +56,7 @@ Namespace Global.A
         Public objfrm_XMLGen20B As NORROTIA.frm_XMLGen20B
         Public objfrm_23B As NORROTIA.frm_23B
         Public objfrm_CurrPreTaxComparison As NORROTIA.frm_CurrPreTaxComparison
-        Public objfrm_DBBackup As NORROTIA.frm_DBBackup
+        Public objfrm_DBBackup As WMCASRV.frm_DBBackup
         Public objfrm_Form2 As NORROTIA.frm_Form2
         Public objfrm_Form17 As NORROTIA.frm_Form17
         Public objfrm_Form18 As NORROTIA.frm_Form18
