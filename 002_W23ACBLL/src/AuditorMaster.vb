@@ -7,7 +7,7 @@ Imports BrasatiaException
 ''' data service. Every remote call sits in the same loop, which asks the user whether to retry,
 ''' stop or exit when the server cannot be reached.
 ''' </summary>
-Public Class AuditorMaster
+Partial Public Class AuditorMaster
     Inherits W23ACBLL.bll_UtilFunction
     ''' <summary>
     ''' Every method's loop shares this value, and it keeps its value between calls on the same

@@ -2,7 +2,7 @@ Imports W23ACEntity
 Imports W23ACDALC
 Imports System.Net.Sockets
 Imports System.Windows.Forms
-Public Class FinancialTag_BLL
+Partial Public Class FinancialTag_BLL
     Inherits bll_UtilFunction
     ''' <summary>
     ''' This field is read by each method's Loop Until test. Only the SocketException branch sets

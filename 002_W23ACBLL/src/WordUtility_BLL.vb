@@ -9,7 +9,7 @@ Imports W23ACEntity
 ''' Documentation		: Class For WordUtility_BLL And Its Operations
 ''' </summary>
 ''' <remarks></remarks>
-Public Class WordUtility_BLL
+Partial Public Class WordUtility_BLL
     Inherits bll_UtilFunction
     
 #Region "Variables"

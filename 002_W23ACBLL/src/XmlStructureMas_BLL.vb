@@ -9,7 +9,7 @@ Imports System.Windows.Forms
 ''' dialog and possibly an exit prompt. Any other exception is shown through ShowMessageError
 ''' and then falls to the Loop While test.
 ''' </summary>
-Public Class XmlStructureMas_BLL
+Partial Public Class XmlStructureMas_BLL
     Inherits bll_UtilFunction
 
     ''' <summary>

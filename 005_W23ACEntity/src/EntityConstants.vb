@@ -692,7 +692,7 @@ Friend Module EntityConstants
     Public Const Lbl_TempDesc As String = "TempDesc"
     Public Const Lbl_TempTypeN As String = "TempTypeN"
     Public Const Lbl_TempTypeS As String = "TempTypeS"
-    Public Const Lbl_TemplateName As String = "TemplateName"
+    Public Const Lbl_TemplateName As String = "TempName"
     Public Const Lbl_WhthrSigned As String = "WhthrSigned"
     Public Const Lbl_Whthr_Ass_Fw As String = "Whthr_Ass_Fw"
     Public Const T_20B_Dir_Detail As String = "20B_Dir_Detail"

@@ -193,6 +193,16 @@ Public Class DesignationMas
         End Set
     End Property
 
+    Private _DesignationCode As String = ""
+    Public Property DesignationCode() As String
+        Get
+            Return Me._DesignationCode
+        End Get
+        Set(ByVal value As String)
+            Me._DesignationCode = value
+        End Set
+    End Property
+
     Private _IsActive As String = ""
     Public Property IsActive() As String
         Get
@@ -210,6 +220,8 @@ Public Class DesignationMas
             Case 1
                 Return Me.Designation
             Case 2
+                Return Me.DesignationCode
+            Case 3
                 Return Me.IsActive
             Case Else
                 Return Nothing
@@ -224,6 +236,8 @@ Public Class DesignationMas
                 Return System.Data.OleDb.OleDbType.VarWChar
             Case 2
                 Return System.Data.OleDb.OleDbType.VarWChar
+            Case 3
+                Return System.Data.OleDb.OleDbType.VarWChar
             Case Else
                 Return Nothing
         End Select
@@ -236,6 +250,8 @@ Public Class DesignationMas
             Case 1
                 Return "Designation"
             Case 2
+                Return "DesignationCode"
+            Case 3
                 Return "IsActive"
             Case Else
                 Return Nothing

@@ -1694,6 +1694,12 @@ Partial Class DirectorMasterAddidtionldetails
         Me.Controls.Add(Me.cmb_Certificate)
         Me.lbl_Certificate = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_Certificate)
+        Me.TextBox1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox1)
+        Me.cmb_snide = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_snide)
+        Me.TextBox47 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox47)
     End Sub
     Friend WithEvents btnLastSAVE As System.Windows.Forms.Button
     Friend WithEvents cmbCountry As WebControl.WebCombo
@@ -1705,4 +1711,7 @@ Partial Class DirectorMasterAddidtionldetails
     Friend WithEvents CheckBox10 As WebControl.WebCheckBox
     Friend WithEvents btnXMLGSTR3B As System.Windows.Forms.Button
     Friend WithEvents BtnGenerateXml As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As WebControl.WebTextBox
+    Friend WithEvents cmb_snide As WebControl.WebCombo
+    Friend WithEvents TextBox47 As WebControl.WebTextBox
 End Class

@@ -1389,6 +1389,160 @@ Partial Class FormADT_1
         Me.Controls.Add(Me.btn_Attach)
         Me.btn_UplTemp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_UplTemp)
+        Me.CheckBox37 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox37)
+        Me.tabTransactionView = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.tabTransactionView)
+        Me.dtpLockDateFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpLockDateFrom)
+        Me.dtpLockDateTo = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpLockDateTo)
+        Me.grpTransaction = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpTransaction)
+        Me.lblLockDateFrom = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLockDateFrom)
+        Me.grpOption5 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption5)
+        Me.lblLockDateTo = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLockDateTo)
+        Me.grpOption4 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption4)
+        Me.lblLocked = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLocked)
+        Me.grpOption3 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption3)
+        Me.lblCurrency = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblCurrency)
+        Me.grpOption2 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption2)
+        Me.lblSellerPurchaser = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblSellerPurchaser)
+        Me.grpOption1 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption1)
+        Me.rdoLong1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLong1)
+        Me.rdoShort1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoShort1)
+        Me.cmsGrid = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmsGrid)
+        Me.btnReport = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnReport)
+        Me.lblRockDatabase = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblRockDatabase)
+        Me.lblTrsDatabase = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTrsDatabase)
+        Me.pnlMain = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlMain)
+        Me.lblSmartDatabase = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblSmartDatabase)
+        Me.btnSaveAndExit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSaveAndExit)
+        Me.btnPrint = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnPrint)
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnExit)
+        Me.btnPrint2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnPrint2)
+        Me.tabMain = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabMain)
+        Me.mnuRemoveCustomer = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.mnuRemoveCustomer)
+        Me.dtpDate1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate1)
+        Me.lblMandatory1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory1)
+        Me.cmbHidden = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbHidden)
+        Me.dtpDate2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate2)
+        Me.lblMandatory2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory2)
+        Me.lblMandatory3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory3)
+        Me.lblMandatory4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory4)
+        Me.lblMandatory5 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory5)
+        Me.lblSharePrice = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblSharePrice)
+        Me.lblMandatory6 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory6)
+        Me.lblMandatory7 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory7)
+        Me.lblUnrealisedGainLoss = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblUnrealisedGainLoss)
+        Me.lblMandatory8 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory8)
+        Me.lblMandatory9 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory9)
+        Me.lblMarketExchange = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMarketExchange)
+        Me.txtAmount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmount)
+        Me.lblLastTransactedPrice = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLastTransactedPrice)
+        Me.lblMandatory10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory10)
+        Me.txtUnitHoldings = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtUnitHoldings)
+        Me.lblMandatory11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory11)
+        Me.lblUnitHoldings = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblUnitHoldings)
+        Me.lblLongShortPosition = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLongShortPosition)
+        Me.lblMandatory12 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory12)
+        Me.lblUnitsExpired = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblUnitsExpired)
+        Me.txtUnitsExpired = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtUnitsExpired)
+        Me.lblCustomerMargins = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblCustomerMargins)
+        Me.lblAmountSettled = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblAmountSettled)
+        Me.lblUnitsInvolved = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblUnitsInvolved)
+        Me.lblMandatory13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMandatory13)
+        Me.txtHidden = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtHidden)
+        Me.lblAccountNo = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblAccountNo)
+        Me.rdoLong5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLong5)
+        Me.rdoShort5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoShort5)
+        Me.rdoLong4 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLong4)
+        Me.rdoShort4 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoShort4)
+        Me.rdoLong3 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLong3)
+        Me.rdoShort3 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoShort3)
+        Me.rdoLong2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLong2)
+        Me.rdoShort2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoShort2)
+        Me.colSelect = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.colSelect)
+        Me.colAccNum = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.colAccNum)
+        Me.CalendarColumn1 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.CalendarColumn1)
+        Me.CalendarColumn2 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.CalendarColumn2)
+        Me.colDesignatedFIs = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.colDesignatedFIs)
+        Me.colHoldingType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.colHoldingType)
+        Me.colClientDetails = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.colClientDetails)
+        Me.colClientReferenceNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.colClientReferenceNo)
+        Me.colTransactionStatus = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.colTransactionStatus)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1408,4 +1562,81 @@ Partial Class FormADT_1
     Friend WithEvents bgwWorker As System.ComponentModel.BackgroundWorker
     Friend WithEvents txtUnitsInvolved As WebControl.WebTextBox
     Friend WithEvents dgvCustomers As GenericDataGridView.GenericDataGridView
+    Friend WithEvents CheckBox37 As System.Windows.Forms.CheckBox
+    Friend WithEvents tabTransactionView As WebControl.WebCheckBox
+    Friend WithEvents dtpLockDateFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpLockDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents grpTransaction As System.Windows.Forms.GroupBox
+    Friend WithEvents lblLockDateFrom As System.Windows.Forms.Label
+    Friend WithEvents grpOption5 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblLockDateTo As System.Windows.Forms.Label
+    Friend WithEvents grpOption4 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblLocked As System.Windows.Forms.Label
+    Friend WithEvents grpOption3 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblCurrency As System.Windows.Forms.Label
+    Friend WithEvents grpOption2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblSellerPurchaser As System.Windows.Forms.Label
+    Friend WithEvents grpOption1 As System.Windows.Forms.GroupBox
+    Friend WithEvents rdoLong1 As WebControl.WebRadioButton
+    Friend WithEvents rdoShort1 As WebControl.WebRadioButton
+    Friend WithEvents cmsGrid As WebControl.WebCombo
+    Friend WithEvents btnReport As System.Windows.Forms.Button
+    Friend WithEvents lblRockDatabase As System.Windows.Forms.Label
+    Friend WithEvents lblTrsDatabase As System.Windows.Forms.Label
+    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents lblSmartDatabase As System.Windows.Forms.Label
+    Friend WithEvents btnSaveAndExit As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnPrint2 As System.Windows.Forms.Button
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents mnuRemoveCustomer As WebControl.WebCheckBox
+    Friend WithEvents dtpDate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMandatory1 As System.Windows.Forms.Label
+    Friend WithEvents cmbHidden As WebControl.WebCombo
+    Friend WithEvents dtpDate2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblMandatory2 As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory3 As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory4 As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory5 As System.Windows.Forms.Label
+    Friend WithEvents lblSharePrice As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory6 As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory7 As System.Windows.Forms.Label
+    Friend WithEvents lblUnrealisedGainLoss As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory8 As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory9 As System.Windows.Forms.Label
+    Friend WithEvents lblMarketExchange As System.Windows.Forms.Label
+    Friend WithEvents txtAmount As WebControl.WebTextBox
+    Friend WithEvents lblLastTransactedPrice As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory10 As System.Windows.Forms.Label
+    Friend WithEvents txtUnitHoldings As WebControl.WebTextBox
+    Friend WithEvents lblMandatory11 As System.Windows.Forms.Label
+    Friend WithEvents lblUnitHoldings As System.Windows.Forms.Label
+    Friend WithEvents lblLongShortPosition As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory12 As System.Windows.Forms.Label
+    Friend WithEvents lblUnitsExpired As System.Windows.Forms.Label
+    Friend WithEvents txtUnitsExpired As WebControl.WebTextBox
+    Friend WithEvents lblCustomerMargins As System.Windows.Forms.Label
+    Friend WithEvents lblAmountSettled As System.Windows.Forms.Label
+    Friend WithEvents lblUnitsInvolved As System.Windows.Forms.Label
+    Friend WithEvents lblMandatory13 As System.Windows.Forms.Label
+    Friend WithEvents txtHidden As WebControl.WebTextBox
+    Friend WithEvents lblAccountNo As System.Windows.Forms.Label
+    Friend WithEvents rdoLong5 As WebControl.WebRadioButton
+    Friend WithEvents rdoShort5 As WebControl.WebRadioButton
+    Friend WithEvents rdoLong4 As WebControl.WebRadioButton
+    Friend WithEvents rdoShort4 As WebControl.WebRadioButton
+    Friend WithEvents rdoLong3 As WebControl.WebRadioButton
+    Friend WithEvents rdoShort3 As WebControl.WebRadioButton
+    Friend WithEvents rdoLong2 As WebControl.WebRadioButton
+    Friend WithEvents rdoShort2 As WebControl.WebRadioButton
+    Friend WithEvents colSelect As GenericDataGridView.GenericDataGridView
+    Friend WithEvents colAccNum As GenericDataGridView.GenericDataGridView
+    Friend WithEvents CalendarColumn1 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents CalendarColumn2 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents colDesignatedFIs As GenericDataGridView.GenericDataGridView
+    Friend WithEvents colHoldingType As WebControl.WebCombo
+    Friend WithEvents colClientDetails As WebControl.WebTextBox
+    Friend WithEvents colClientReferenceNo As WebControl.WebTextBox
+    Friend WithEvents colTransactionStatus As WebControl.WebTextBox
 End Class

@@ -578,6 +578,8 @@
         Me.GroupBox5.PerformLayout()
         Me.validation = New System.Windows.Forms.TextBox()
         Me.Controls.Add(Me.validation)
+        Me.validation = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.validation)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -623,4 +625,5 @@
     Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column16 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column17 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents validation As System.Windows.Forms.TextBox
 End Class

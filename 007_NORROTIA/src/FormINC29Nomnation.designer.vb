@@ -600,6 +600,15 @@ Partial Class FormINC29Nomnation
         Me.Controls.Add(Me.cboTypeOfDirector2)
         Me.cboTypeOfDirector3 = New WebControl.WebCombo()
         Me.Controls.Add(Me.cboTypeOfDirector3)
+        Me.cmb_tehsil = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_tehsil)
+        Me.cmb_VitrciudtT = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_VitrciudtT)
+        Me.cmb_Year = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Year)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents cmb_tehsil As WebControl.WebCombo
+    Friend WithEvents cmb_VitrciudtT As WebControl.WebCombo
+    Friend WithEvents cmb_Year As WebControl.WebCombo
 End Class

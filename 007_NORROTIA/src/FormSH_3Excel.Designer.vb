@@ -415,6 +415,9 @@ Partial Class FormSH_3Excel
         Me.Response = New System.Windows.Forms.DialogResult()
         Me.resa = New System.Windows.Forms.DialogResult()
         Me.response = New System.Windows.Forms.DialogResult()
+        Me.tbpage = New System.Windows.Forms.TabPage()
+        Me.objFramer = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.objFramer)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -447,4 +450,6 @@ Partial Class FormSH_3Excel
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents tbpage As System.Windows.Forms.TabPage
+    Friend WithEvents objFramer As AxDSOFramer.AxFramerControl
 End Class

@@ -695,6 +695,24 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.btnGetCINDetails)
         Me.lvi = New System.Windows.Forms.ListViewItem()
         Me.Controls.Add(Me.lvi)
+        Me.cmbQualification = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbQualification)
+        Me.cmbRegState = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbRegState)
+        Me.cmbNationlity = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbNationlity)
+        Me.cmbAuthcountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAuthcountry)
+        Me.cmbAuthState = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAuthState)
+        Me.lvi = New System.Windows.Forms.ListViewItem()
+        Me.Controls.Add(Me.lvi)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents cmbQualification As WebControl.WebCombo
+    Friend WithEvents cmbRegState As WebControl.WebCombo
+    Friend WithEvents cmbNationlity As WebControl.WebCombo
+    Friend WithEvents cmbAuthcountry As WebControl.WebCombo
+    Friend WithEvents cmbAuthState As WebControl.WebCombo
+    Friend WithEvents lvi As System.Windows.Forms.ListViewItem
 End Class

@@ -426,6 +426,7 @@ Partial Class FrmSHExealReport
         Me.DSO = New AxDSOFramer.AxFramerControl()
         Me.Controls.Add(Me.DSO)
         Me.Tab_doc_1 = New System.Windows.Forms.TabPage()
+        Me.Tab_doc_1 = New System.Windows.Forms.TabPage()
         Me.ResumeLayout(False)
 
     End Sub
@@ -458,4 +459,5 @@ Partial Class FrmSHExealReport
     Friend WithEvents dtp_from As System.Windows.Forms.DateTimePicker
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Tab_doc_1 As System.Windows.Forms.TabPage
 End Class

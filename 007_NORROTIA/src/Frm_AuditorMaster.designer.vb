@@ -1677,6 +1677,151 @@ Partial Class Frm_AuditorMaster
         Me.Controls.Add(Me.Label36)
         Me.WebCombo3 = New WebControl.WebCombo()
         Me.Controls.Add(Me.WebCombo3)
+        Me.Grp_Contact = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.Grp_Contact)
+        Me.wtb_Contact = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Contact)
+        Me.Grp_Tele = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.Grp_Tele)
+        Me.Wtb_Tele_Country = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Wtb_Tele_Country)
+        Me.cms_Search = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cms_Search)
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label57)
+        Me.Label59 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label59)
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label44)
+        Me.gpn_Search = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.gpn_Search)
+        Me.Label99 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label99)
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label43)
+        Me.btn_Search = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Search)
+        Me.Label46 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label46)
+        Me.btn_Import = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Import)
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label41)
+        Me.btn_AddAud = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_AddAud)
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label42)
+        Me.grp_SearchList = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_SearchList)
+        Me.FraCompanyInfo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.FraCompanyInfo)
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label45)
+        Me.Grp_Address = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.Grp_Address)
+        Me.Label60 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label60)
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label58)
+        Me.Wtb_Tele_STD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Wtb_Tele_STD)
+        Me.btn_Apply = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Apply)
+        Me.Btn_Close = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Btn_Close)
+        Me.Label61 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label61)
+        Me.Label62 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label62)
+        Me.Label63 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label63)
+        Me.wtb_Email_BCC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Email_BCC)
+        Me.Label56 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label56)
+        Me.rdb_Yes = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Yes)
+        Me.rdb_No = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_No)
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label64)
+        Me.Label55 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label55)
+        Me.Label65 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label65)
+        Me.wtb_Fax_No = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Fax_No)
+        Me.wtb_Tele_No = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Tele_No)
+        Me.del_Search = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.del_Search)
+        Me.bgw_Search = New System.ComponentModel.BackgroundWorker()
+        Me.wtb_Search = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Search)
+        Me.lvw_Search = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_Search)
+        Me.btn_new = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_new)
+        Me.wcb_Branch = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wcb_Branch)
+        Me.lbl_branch = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_branch)
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label53)
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label52)
+        Me.Label51 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label51)
+        Me.Label50 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label50)
+        Me.wcb_Auditor_Designation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wcb_Auditor_Designation)
+        Me.Label104 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label104)
+        Me.wtb_Auditor_Int = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Auditor_Int)
+        Me.Label96 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label96)
+        Me.wcb_Auditor_Type = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wcb_Auditor_Type)
+        Me.Label106 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label106)
+        Me.Label107 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label107)
+        Me.wtb_audManag_Email = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_audManag_Email)
+        Me.wtb_audResp_User_ID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_audResp_User_ID)
+        Me.Label119 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label119)
+        Me.Wtb_AudPlace = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Wtb_AudPlace)
+        Me.Label75 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label75)
+        Me.wtb_auditor_name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_auditor_name)
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label76)
+        Me.wtb_Email = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Email)
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label54)
+        Me.wtb_Country = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Country)
+        Me.wtb_Mobile_no = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_Mobile_no)
+        Me.Label49 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label49)
+        Me.Label47 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label47)
+        Me.wtb_City = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_City)
+        Me.wtb_address = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.wtb_address)
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label39)
+        Me.Label48 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label48)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1696,4 +1841,77 @@ Partial Class Frm_AuditorMaster
     Friend WithEvents cmdAuditor As System.Windows.Forms.Button
     Friend WithEvents cmdWatch As System.Windows.Forms.Button
     Friend WithEvents cboA10 As WebControl.WebCombo
+    Friend WithEvents Grp_Contact As System.Windows.Forms.GroupBox
+    Friend WithEvents wtb_Contact As WebControl.WebTextBox
+    Friend WithEvents Grp_Tele As System.Windows.Forms.GroupBox
+    Friend WithEvents Wtb_Tele_Country As WebControl.WebTextBox
+    Friend WithEvents cms_Search As WebControl.WebCombo
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents gpn_Search As WebControl.WebTextBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents btn_Search As System.Windows.Forms.Button
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents btn_Import As System.Windows.Forms.Button
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents btn_AddAud As System.Windows.Forms.Button
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents grp_SearchList As System.Windows.Forms.GroupBox
+    Friend WithEvents FraCompanyInfo As WebControl.WebTextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Grp_Address As System.Windows.Forms.GroupBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Wtb_Tele_STD As WebControl.WebTextBox
+    Friend WithEvents btn_Apply As System.Windows.Forms.Button
+    Friend WithEvents Btn_Close As System.Windows.Forms.Button
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents wtb_Email_BCC As WebControl.WebTextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents rdb_Yes As WebControl.WebRadioButton
+    Friend WithEvents rdb_No As WebControl.WebRadioButton
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents wtb_Fax_No As WebControl.WebTextBox
+    Friend WithEvents wtb_Tele_No As WebControl.WebTextBox
+    Friend WithEvents del_Search As WebControl.WebCheckBox
+    Friend WithEvents bgw_Search As System.ComponentModel.BackgroundWorker
+    Friend WithEvents wtb_Search As WebControl.WebTextBox
+    Friend WithEvents lvw_Search As System.Windows.Forms.ListView
+    Friend WithEvents btn_new As System.Windows.Forms.Button
+    Friend WithEvents wcb_Branch As WebControl.WebCombo
+    Friend WithEvents lbl_branch As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents wcb_Auditor_Designation As WebControl.WebCombo
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents wtb_Auditor_Int As WebControl.WebTextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents wcb_Auditor_Type As WebControl.WebCombo
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents wtb_audManag_Email As WebControl.WebTextBox
+    Friend WithEvents wtb_audResp_User_ID As WebControl.WebTextBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Wtb_AudPlace As WebControl.WebTextBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents wtb_auditor_name As WebControl.WebTextBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents wtb_Email As WebControl.WebTextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents wtb_Country As WebControl.WebTextBox
+    Friend WithEvents wtb_Mobile_no As WebControl.WebTextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents wtb_City As WebControl.WebTextBox
+    Friend WithEvents wtb_address As WebControl.WebTextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
 End Class

@@ -595,6 +595,81 @@ Partial Class Frm_CompanyMas
         Me.Controls.Add(Me.Cmb_AssettypCrit)
         Me.Txt_AssName = New WebControl.WebTextBox()
         Me.Controls.Add(Me.Txt_AssName)
+        Me.tsTabMonth_Mc_CDDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTabMonth_Mc_CDDA)
+        Me.tsTblDate_Mc_CDDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTblDate_Mc_CDDA)
+        Me.tsTblName_Mc_CDDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTblName_Mc_CDDA)
+        Me.tsTblAddressNP_Mc_CDDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTblAddressNP_Mc_CDDA)
+        Me.tsTblPerAddress_Mc_CDDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTblPerAddress_Mc_CDDA)
+        Me.tsTblCngAddress = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTblCngAddress)
+        Me.tblAuditDetails = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tblAuditDetails)
+        Me.tsTabMonth_Mc_Bank = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tsTabMonth_Mc_Bank)
+        Me.TsTxt_CDDA_CNM = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TsTxt_CDDA_CNM)
+        Me.Cmb_PanNo = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_PanNo)
+        Me.chk_aadhar = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_aadhar)
+        Me.rdb_VerifiedYes1 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_VerifiedYes1)
+        Me.rdb_IdentityV = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_IdentityV)
+        Me.Cmb_regoffcontact = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_regoffcontact)
+        Me.Cmb_corpoffcontact = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_corpoffcontact)
+        Me.txt_numofsub = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_numofsub)
+        Me.rdb_VerifiedNo1 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_VerifiedNo1)
+        Me.rdb_Identity_VNo = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_Identity_VNo)
+        Me.cmb_companysubcat = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_companysubcat)
+        Me.dtp_VerificationDclrs = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_VerificationDclrs)
+        Me.rdb_VPrivatey = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_VPrivatey)
+        Me.rdb_vpubliclc = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_vpubliclc)
+        Me.radAudit_bk = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radAudit_bk)
+        Me.rdoAudit_bk = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAudit_bk)
+        Me.tab_form = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tab_form)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents tsTabMonth_Mc_CDDA As WebControl.WebTextBox
+    Friend WithEvents tsTblDate_Mc_CDDA As WebControl.WebTextBox
+    Friend WithEvents tsTblName_Mc_CDDA As WebControl.WebTextBox
+    Friend WithEvents tsTblAddressNP_Mc_CDDA As WebControl.WebTextBox
+    Friend WithEvents tsTblPerAddress_Mc_CDDA As WebControl.WebTextBox
+    Friend WithEvents tsTblCngAddress As WebControl.WebTextBox
+    Friend WithEvents tblAuditDetails As WebControl.WebTextBox
+    Friend WithEvents tsTabMonth_Mc_Bank As WebControl.WebTextBox
+    Friend WithEvents TsTxt_CDDA_CNM As WebControl.WebTextBox
+    Friend WithEvents Cmb_PanNo As WebControl.WebCombo
+    Friend WithEvents chk_aadhar As System.Windows.Forms.CheckBox
+    Friend WithEvents rdb_VerifiedYes1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_IdentityV As System.Windows.Forms.RadioButton
+    Friend WithEvents Cmb_regoffcontact As WebControl.WebCombo
+    Friend WithEvents Cmb_corpoffcontact As WebControl.WebCombo
+    Friend WithEvents txt_numofsub As WebControl.WebTextBox
+    Friend WithEvents rdb_VerifiedNo1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_Identity_VNo As System.Windows.Forms.RadioButton
+    Friend WithEvents cmb_companysubcat As WebControl.WebCombo
+    Friend WithEvents dtp_VerificationDclrs As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdb_VPrivatey As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_vpubliclc As System.Windows.Forms.RadioButton
+    Friend WithEvents radAudit_bk As WebControl.WebCheckBox
+    Friend WithEvents rdoAudit_bk As WebControl.WebRadioButton
+    Friend WithEvents tab_form As System.Windows.Forms.TabControl
 End Class

@@ -2301,6 +2301,34 @@ Partial Class Frm_DirectorMas
         Me.Controls.Add(Me.btn_GotoDir3)
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.Controls.Add(Me.GroupBox6)
+        Me.txtFirstname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFirstname)
+        Me.txtMiddleName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMiddleName)
+        Me.txtLastName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLastName)
+        Me.txtFatherName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFatherName)
+        Me.cmbDesignation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDesignation)
+        Me.txtCity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCity)
+        Me.txtAddress1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddress1)
+        Me.txtAddress2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddress2)
+        Me.cmbCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCountry)
+        Me.txtPanNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPanNo)
+        Me.txtPINCODE = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPINCODE)
+        Me.DateTimePicker3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker3)
+        Me.txt_CntryCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CntryCode)
+        Me.Cmb_Desg = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_Desg)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2435,4 +2463,18 @@ Partial Class Frm_DirectorMas
     Friend WithEvents cmdInPanAdditionalDetial As System.Windows.Forms.Button
     Friend WithEvents Btn_Cancel As System.Windows.Forms.Button
     Friend WithEvents btn_Insert As System.Windows.Forms.Button
+    Friend WithEvents txtFirstname As WebControl.WebTextBox
+    Friend WithEvents txtMiddleName As WebControl.WebTextBox
+    Friend WithEvents txtLastName As WebControl.WebTextBox
+    Friend WithEvents txtFatherName As WebControl.WebTextBox
+    Friend WithEvents cmbDesignation As WebControl.WebCombo
+    Friend WithEvents txtCity As WebControl.WebTextBox
+    Friend WithEvents txtAddress1 As WebControl.WebTextBox
+    Friend WithEvents txtAddress2 As WebControl.WebTextBox
+    Friend WithEvents cmbCountry As WebControl.WebCombo
+    Friend WithEvents txtPanNo As WebControl.WebTextBox
+    Friend WithEvents txtPINCODE As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_CntryCode As WebControl.WebTextBox
+    Friend WithEvents Cmb_Desg As WebControl.WebCombo
 End Class

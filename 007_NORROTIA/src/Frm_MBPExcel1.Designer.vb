@@ -406,6 +406,8 @@ Partial Class Frm_MBPExcel1
         Me.Controls.Add(Me.AxFramerControl5)
         Me.framer = New AxDSOFramer.AxFramerControl()
         Me.Controls.Add(Me.framer)
+        Me.framer = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.framer)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -439,4 +441,5 @@ Partial Class Frm_MBPExcel1
     Friend WithEvents btn_print As System.Windows.Forms.Button
     Friend WithEvents Label7 As System.Windows.Forms.Label
 
+    Friend WithEvents framer As AxDSOFramer.AxFramerControl
 End Class

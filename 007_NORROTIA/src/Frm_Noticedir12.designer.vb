@@ -240,6 +240,10 @@ Partial Class frm_Noticedir12
         Me.Controls.Add(Me.cmb)
         Me.acmb = New WebControl.WebCombo()
         Me.Controls.Add(Me.acmb)
+        Me.cmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb)
+        Me.acmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.acmb)
         Me.ResumeLayout(False)
 
     End Sub
@@ -257,4 +261,6 @@ Partial Class frm_Noticedir12
     Friend WithEvents rbn_PDF As System.Windows.Forms.RadioButton
     Friend WithEvents rbn_word As System.Windows.Forms.RadioButton
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents cmb As WebControl.WebCombo
+    Friend WithEvents acmb As WebControl.WebCombo
 End Class

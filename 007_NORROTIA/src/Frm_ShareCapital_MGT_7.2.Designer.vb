@@ -887,6 +887,147 @@ Partial Class Frm_ShareCapital_MGT_7
         Me.Controls.Add(Me.__n75046585de3d1d05fdf793a3)
         Me.__n76041893ded822cad95e7825 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__n76041893ded822cad95e7825)
+        Me.lblclassname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lblclassname)
+        Me.___n332078622e9d44ebffd2e1df = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n332078622e9d44ebffd2e1df)
+        Me.___ncde0a477c1bd5d1169068fae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ncde0a477c1bd5d1169068fae)
+        Me.___ne707bb0255363ce4af4d59c8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ne707bb0255363ce4af4d59c8)
+        Me.___n62c5e5f8411632eb7f39af42 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n62c5e5f8411632eb7f39af42)
+        Me.___n34d9ef9208d1b26bc3c7c614 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n34d9ef9208d1b26bc3c7c614)
+        Me.___na352b1a99ea9f8e7a2db9014 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___na352b1a99ea9f8e7a2db9014)
+        Me.___ndf5a59a3fc11519aaa5e9566 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ndf5a59a3fc11519aaa5e9566)
+        Me.___n5c6037e17112ad2502ced33a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n5c6037e17112ad2502ced33a)
+        Me.___ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ne8546cc76760ca144478fd5a)
+        Me.___n9c85ae29c8bdc4831e0bebe9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n9c85ae29c8bdc4831e0bebe9)
+        Me.___n97593e9d571686f39790eeee = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n97593e9d571686f39790eeee)
+        Me.___nc3cc23dd4a7202e19f344b6a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nc3cc23dd4a7202e19f344b6a)
+        Me.___n05565904fe65aa6c49626e54 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n05565904fe65aa6c49626e54)
+        Me.___nae73cbf5ed35a09a919057d9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nae73cbf5ed35a09a919057d9)
+        Me.___ne52a17ac92fe77c8d553d5a4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ne52a17ac92fe77c8d553d5a4)
+        Me.___n556fc67dccaa745d4770d698 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n556fc67dccaa745d4770d698)
+        Me.___n0cbe2530826620a35c083d1e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n0cbe2530826620a35c083d1e)
+        Me.___n19d2caac5b173e21e7f0e6a7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n19d2caac5b173e21e7f0e6a7)
+        Me.___nd10c8375d0a88efd1bb0fa1a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nd10c8375d0a88efd1bb0fa1a)
+        Me.___n167fa3bd837a7c1db48f1fdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n167fa3bd837a7c1db48f1fdd)
+        Me.___nbc5959f43bc6e47175374b67 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nbc5959f43bc6e47175374b67)
+        Me.___n6c166939bbd94a6b63f83d11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n6c166939bbd94a6b63f83d11)
+        Me.___nfbc5bc32805d29f815000497 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nfbc5bc32805d29f815000497)
+        Me.___nd388221116240aed3ee378a5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nd388221116240aed3ee378a5)
+        Me.___n56b0b5c83946730ecf5ab1ec = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n56b0b5c83946730ecf5ab1ec)
+        Me.___nce175b867a1e88f9a5799858 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nce175b867a1e88f9a5799858)
+        Me.___ned84881810218c8698a054fd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ned84881810218c8698a054fd)
+        Me.___n0dcf836e8c7001d0faf4a4b2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n0dcf836e8c7001d0faf4a4b2)
+        Me.___nbeead77994cf573341ec17b5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nbeead77994cf573341ec17b5)
+        Me.___ne52d9c508c502347344d8c07 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___ne52d9c508c502347344d8c07)
+        Me.___n4d7b3ef7300acf70c892d832 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n4d7b3ef7300acf70c892d832)
+        Me.___nf299791cddd3d6664f667084 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nf299791cddd3d6664f667084)
+        Me.___n2f0fd1e89b8de1d57292742e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n2f0fd1e89b8de1d57292742e)
+        Me.___nab897fbdedfa502b2d839b6a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___nab897fbdedfa502b2d839b6a)
+        Me.___n4a64a107f0cb32536e5bce6c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n4a64a107f0cb32536e5bce6c)
+        Me.___n2b4c342f5433ebe591a1da77 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n2b4c342f5433ebe591a1da77)
+        Me.___n7f5465b4bea12e7c94f8ff2e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.___n7f5465b4bea12e7c94f8ff2e)
+        Me.__nabaf3907d9d8ae0f0abff3e5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nabaf3907d9d8ae0f0abff3e5)
+        Me.__na5d1bfc41f7c667e3904d7c6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na5d1bfc41f7c667e3904d7c6)
+        Me.__n9fb9d223021739797a567e44 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n9fb9d223021739797a567e44)
+        Me.__n3da5c199770b6698291ece54 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3da5c199770b6698291ece54)
+        Me.__n92eba72bd612cf1d4846597b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n92eba72bd612cf1d4846597b)
+        Me.__na7c8b8d447cd4c99415c906a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na7c8b8d447cd4c99415c906a)
+        Me.__n7991e5727f4e5f4d6d8e679e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7991e5727f4e5f4d6d8e679e)
+        Me.__nee9040f65c341855e070ff43 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nee9040f65c341855e070ff43)
+        Me.__n8655173af1ec080de2dae0c6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents lblclassname As WebControl.WebTextBox
+    Friend WithEvents ___n332078622e9d44ebffd2e1df As WebControl.WebTextBox
+    Friend WithEvents ___ncde0a477c1bd5d1169068fae As WebControl.WebTextBox
+    Friend WithEvents ___ne707bb0255363ce4af4d59c8 As WebControl.WebTextBox
+    Friend WithEvents ___n62c5e5f8411632eb7f39af42 As WebControl.WebTextBox
+    Friend WithEvents ___n34d9ef9208d1b26bc3c7c614 As WebControl.WebTextBox
+    Friend WithEvents ___na352b1a99ea9f8e7a2db9014 As WebControl.WebTextBox
+    Friend WithEvents ___ndf5a59a3fc11519aaa5e9566 As WebControl.WebTextBox
+    Friend WithEvents ___n5c6037e17112ad2502ced33a As WebControl.WebTextBox
+    Friend WithEvents ___ne8546cc76760ca144478fd5a As WebControl.WebTextBox
+    Friend WithEvents ___n9c85ae29c8bdc4831e0bebe9 As WebControl.WebTextBox
+    Friend WithEvents ___n97593e9d571686f39790eeee As WebControl.WebTextBox
+    Friend WithEvents ___nc3cc23dd4a7202e19f344b6a As WebControl.WebTextBox
+    Friend WithEvents ___n05565904fe65aa6c49626e54 As WebControl.WebTextBox
+    Friend WithEvents ___nae73cbf5ed35a09a919057d9 As WebControl.WebTextBox
+    Friend WithEvents ___ne52a17ac92fe77c8d553d5a4 As WebControl.WebTextBox
+    Friend WithEvents ___n556fc67dccaa745d4770d698 As WebControl.WebTextBox
+    Friend WithEvents ___n0cbe2530826620a35c083d1e As WebControl.WebTextBox
+    Friend WithEvents ___n19d2caac5b173e21e7f0e6a7 As WebControl.WebTextBox
+    Friend WithEvents ___nd10c8375d0a88efd1bb0fa1a As WebControl.WebTextBox
+    Friend WithEvents ___n167fa3bd837a7c1db48f1fdd As WebControl.WebTextBox
+    Friend WithEvents ___nbc5959f43bc6e47175374b67 As WebControl.WebTextBox
+    Friend WithEvents ___n6c166939bbd94a6b63f83d11 As WebControl.WebTextBox
+    Friend WithEvents ___nfbc5bc32805d29f815000497 As WebControl.WebTextBox
+    Friend WithEvents ___nd388221116240aed3ee378a5 As WebControl.WebTextBox
+    Friend WithEvents ___n56b0b5c83946730ecf5ab1ec As WebControl.WebTextBox
+    Friend WithEvents ___nce175b867a1e88f9a5799858 As WebControl.WebTextBox
+    Friend WithEvents ___ned84881810218c8698a054fd As WebControl.WebTextBox
+    Friend WithEvents ___n0dcf836e8c7001d0faf4a4b2 As WebControl.WebTextBox
+    Friend WithEvents ___nbeead77994cf573341ec17b5 As WebControl.WebTextBox
+    Friend WithEvents ___ne52d9c508c502347344d8c07 As WebControl.WebTextBox
+    Friend WithEvents ___n4d7b3ef7300acf70c892d832 As WebControl.WebTextBox
+    Friend WithEvents ___nf299791cddd3d6664f667084 As WebControl.WebTextBox
+    Friend WithEvents ___n2f0fd1e89b8de1d57292742e As WebControl.WebTextBox
+    Friend WithEvents ___nab897fbdedfa502b2d839b6a As WebControl.WebTextBox
+    Friend WithEvents ___n4a64a107f0cb32536e5bce6c As WebControl.WebTextBox
+    Friend WithEvents ___n2b4c342f5433ebe591a1da77 As WebControl.WebTextBox
+    Friend WithEvents ___n7f5465b4bea12e7c94f8ff2e As WebControl.WebTextBox
+    Friend WithEvents __nabaf3907d9d8ae0f0abff3e5 As WebControl.WebTextBox
+    Friend WithEvents __na5d1bfc41f7c667e3904d7c6 As WebControl.WebTextBox
+    Friend WithEvents __n9fb9d223021739797a567e44 As WebControl.WebTextBox
+    Friend WithEvents __n3da5c199770b6698291ece54 As WebControl.WebTextBox
+    Friend WithEvents __n92eba72bd612cf1d4846597b As WebControl.WebTextBox
+    Friend WithEvents __na7c8b8d447cd4c99415c906a As WebControl.WebTextBox
+    Friend WithEvents __n7991e5727f4e5f4d6d8e679e As WebControl.WebTextBox
+    Friend WithEvents __nee9040f65c341855e070ff43 As WebControl.WebTextBox
+    Friend WithEvents __n8655173af1ec080de2dae0c6 As WebControl.WebTextBox
 End Class

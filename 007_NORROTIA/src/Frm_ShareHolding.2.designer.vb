@@ -1997,6 +1997,648 @@ Partial Class Frm_ShareHolding
         Me.Controls.Add(Me.NoOfShare_Sub27)
         Me.Btn_Cancel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Btn_Cancel)
+        Me.txtOtherHolding03_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding03_twe)
+        Me.txtOtherHolding04_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding04_twe)
+        Me.txtOtherHolding05_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding05_twe)
+        Me.txtOtherHolding06_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding06_twe)
+        Me.txtOtherHolding07_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding07_twe)
+        Me.txtOtherHolding08_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding08_twe)
+        Me.txtOtherHolding09_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding09_twe)
+        Me.txtOtherHolding10_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding10_twe)
+        Me.txtOtherHolding11_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding11_twe)
+        Me.txtOtherHolding01_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding01_twe)
+        Me.txtOtherHolding02_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHolding02_twe)
+        Me.txtOtherHoldingTotal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherHoldingTotal)
+        Me.txtAssociatesofpromotershareheld_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAssociatesofpromotershareheld_CY_twe)
+        Me.txtOthererelativesofpromotershareheld_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthererelativesofpromotershareheld_CY_twe)
+        Me.txtAnyotherinterestingroup_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAnyotherinterestingroup_CY_twe)
+        Me.txtOthersamegroup_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthersamegroup_CY_twe)
+        Me.txtCentralGovt_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCentralGovt_CY_twe)
+        Me.txtStateGovt_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtStateGovt_CY_twe)
+        Me.txtBankFinancialInst_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBankFinancialInst_CY_twe)
+        Me.txtInsuranceCompanies_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtInsuranceCompanies_CY_twe)
+        Me.txtForeignInstitutional_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtForeignInstitutional_CY_twe)
+        Me.txtForeignstockexchanges_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtForeignstockexchanges_CY_twe)
+        Me.txtDirectorRelative_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorRelative_CY_twe)
+        Me.txtSubsidiariesofpromotershareheld_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSubsidiariesofpromotershareheld_CY_twe)
+        Me.txtNoofsharestakenallothershareholders_CY = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoofsharestakenallothershareholders_CY)
+        Me.txtReconciliationItem02_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem02_CY_twe)
+        Me.txtReconciliationItem03_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem03_CY_twe)
+        Me.txtReconciliationItem04_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem04_CY_twe)
+        Me.txtReconciliationItem05_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem05_CY_twe)
+        Me.txtReconciliationItem06_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem06_CY_twe)
+        Me.txtReconciliationItem07_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem07_CY_twe)
+        Me.txtReconciliationItem08_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem08_CY_twe)
+        Me.txtReconciliationItem09_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem09_CY_twe)
+        Me.txtReconciliationItem10_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem10_CY_twe)
+        Me.txtReconciliationItem11_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem11_CY_twe)
+        Me.txtReconciliationItem12_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem12_CY_twe)
+        Me.txtReconciliationItem14_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem14_CY_twe)
+        Me.txtReconciliationItem01_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationItem01_CY_twe)
+        Me.txtReconciliationofnumberofsharesatbeginningandatthe_CY = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtReconciliationofnumberofsharesatbeginningandatthe_CY)
+        Me.txtAssociatesofpromotershareheld_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAssociatesofpromotershareheld_PY_twe)
+        Me.txtOthererelativesofpromotershareheld_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthererelativesofpromotershareheld_PY_twe)
+        Me.txtAnyotherinterestingroup_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAnyotherinterestingroup_PY_twe)
+        Me.txtOthersamegroup_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthersamegroup_PY_twe)
+        Me.txtCentralGovt_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCentralGovt_PY_twe)
+        Me.txtStateGovt_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtStateGovt_PY_twe)
+        Me.txtBankFinancialInst_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBankFinancialInst_PY_twe)
+        Me.txtInsuranceCompanies_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtInsuranceCompanies_PY_twe)
+        Me.txtForeignInstitutional_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtForeignInstitutional_PY_twe)
+        Me.txtForeignstockexchanges_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtForeignstockexchanges_PY_twe)
+        Me.txtDirectorRelative_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorRelative_PY_twe)
+        Me.txtSubsidiariesofpromotershareheld_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSubsidiariesofpromotershareheld_PY_twe)
+        Me.txtNoofsharestakenallothershareholders_PY = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoofsharestakenallothershareholders_PY)
+        Me.txtPromoterHolding03_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding03_PY_twe)
+        Me.txtPromoterHolding04_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding04_PY_twe)
+        Me.txtPromoterHolding05_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding05_PY_twe)
+        Me.txtPromoterHolding06_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding06_PY_twe)
+        Me.txtPromoterHolding07_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding07_PY_twe)
+        Me.txtPromoterHolding08_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding08_PY_twe)
+        Me.txtPromoterHolding09_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding09_PY_twe)
+        Me.txtPromoterHolding10_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding10_PY_twe)
+        Me.txtPromoterHolding11_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding11_PY_twe)
+        Me.txtPromoterHolding12_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding12_PY_twe)
+        Me.txtPromoterHolding01_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding01_PY_twe)
+        Me.txtNoofsharesheldbypromoters_PY = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoofsharesheldbypromoters_PY)
+        Me.txtPromoterHolding02_PY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding02_PY_twe)
+        Me.txtPromoterHolding03_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding03_CY_twe)
+        Me.txtPromoterHolding04_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding04_CY_twe)
+        Me.txtPromoterHolding05_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding05_CY_twe)
+        Me.txtPromoterHolding06_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding06_CY_twe)
+        Me.txtPromoterHolding07_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding07_CY_twe)
+        Me.txtPromoterHolding08_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding08_CY_twe)
+        Me.txtPromoterHolding09_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding09_CY_twe)
+        Me.txtPromoterHolding10_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding10_CY_twe)
+        Me.txtPromoterHolding11_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding11_CY_twe)
+        Me.txtPromoterHolding01_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding01_CY_twe)
+        Me.txtNoofsharesheldbypromoters_CY = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoofsharesheldbypromoters_CY)
+        Me.txtPromoterHolding02_CY_twe = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPromoterHolding02_CY_twe)
+        Me.GupTitleMarkedDolTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleMarkedDolTxt)
+        Me.GupTotalSharesOther1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesOther1Txt)
+        Me.GupTitleBackDolMarTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleBackDolMarTxt)
+        Me.GupTitleTotalClsDate3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleTotalClsDate3Txt)
+        Me.GupTitleTotalClsDate1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleTotalClsDate1Txt)
+        Me.GupTitleTotalClsDate2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleTotalClsDate2Txt)
+        Me.GupTitleSharesListedHC1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleSharesListedHC1Txt)
+        Me.GupTitleAbsDolDateCount1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleAbsDolDateCount1Txt)
+        Me.GupTitle2a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitle2a)
+        Me.GupTitleNoOfHoldingsDollTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleNoOfHoldingsDollTxt)
+        Me.GupTotalSharesOther2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesOther2Txt)
+        Me.GupTitle4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitle4)
+        Me.GupTitle1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitle1)
+        Me.GupTitleDivTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleDivTxt)
+        Me.GupTitleDolTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleDolTxt)
+        Me.GupTitleBackDolTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleBackDolTxt)
+        Me.GupTitlePercTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitlePercTxt)
+        Me.GupTitleAbsDolDateCount2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleAbsDolDateCount2Txt)
+        Me.GupTitleB01Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB01Txt)
+        Me.GupHeader1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupHeader1Txt)
+        Me.GupHeader2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupHeader2Txt)
+        Me.GupHeader3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupHeader3Txt)
+        Me.GupTotalSharesB1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesB1Txt)
+        Me.GupTitleB02Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB02Txt)
+        Me.GupTitleB03Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB03Txt)
+        Me.GupTitleB04Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB04Txt)
+        Me.GupTitleB05Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB05Txt)
+        Me.GupTitleB06Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB06Txt)
+        Me.GupTitleB07Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB07Txt)
+        Me.GupTitleB08Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB08Txt)
+        Me.GupTitleB09Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB09Txt)
+        Me.GupTitleB10Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB10Txt)
+        Me.GupTitleB11Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB11Txt)
+        Me.GupTitleB12Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB12Txt)
+        Me.GupTitleB13Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB13Txt)
+        Me.GupTitleB14Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB14Txt)
+        Me.GupTitleB15Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB15Txt)
+        Me.GupTotalSharesB2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesB2Txt)
+        Me.GupFromTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupFromTxt)
+        Me.GupTotalSharesB3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesB3Txt)
+        Me.GupToTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupToTxt)
+        Me.GupTitleB16Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleB16Txt)
+        Me.GupTotalSharesB4Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesB4Txt)
+        Me.GupTitleC1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleC1Txt)
+        Me.GupTotalSharesC1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesC1Txt)
+        Me.GupTitleC2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleC2Txt)
+        Me.GupTitleC3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleC3Txt)
+        Me.GupTotalSharesC2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesC2Txt)
+        Me.GupTotalSharesC3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesC3Txt)
+        Me.GupTitleD1Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD1Txt)
+        Me.GupColumnD01Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD01Txt)
+        Me.GupColumnD02Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD02Txt)
+        Me.GupColumnD03Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD03Txt)
+        Me.GupColumnD04Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD04Txt)
+        Me.GupColumnD05Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD05Txt)
+        Me.GupColumnD06Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD06Txt)
+        Me.GupColumnD07Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD07Txt)
+        Me.GupTotalListedHkTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalListedHkTxt)
+        Me.GupColumnD08Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD08Txt)
+        Me.GupColumnD09Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD09Txt)
+        Me.GupColumnD10Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD10Txt)
+        Me.GupColumnD11Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupColumnD11Txt)
+        Me.GupTitleD2Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD2Txt)
+        Me.GupTitleD3Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD3Txt)
+        Me.GupTitleD4Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD4Txt)
+        Me.GupTitleD5Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD5Txt)
+        Me.GupTitleD6Txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTitleD6Txt)
+        Me.GupTotalSharesHkTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GupTotalSharesHkTxt)
+        Me.lbl_ShareRow09 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow09)
+        Me.lbl_ShareCol4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol4)
+        Me.lbl_ShareRow11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow11)
+        Me.lbl_ShareRow13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow13)
+        Me.lbl_ShareRow12 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow12)
+        Me.lbl_ShareRow14 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow14)
+        Me.lbl_ShareRow17 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow17)
+        Me.lbl_ShareRow15 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow15)
+        Me.lbl_Info1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Info1)
+        Me.lbl_Info2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Info2)
+        Me.lbl_Info3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Info3)
+        Me.lbl_ShareCol5 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol5)
+        Me.lbl_ShareRow18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow18)
+        Me.lbl_ShareRow19 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow19)
+        Me.lbl_ShareRow20 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow20)
+        Me.lbl_ShareRow21 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow21)
+        Me.lbl_ShareRow22 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow22)
+        Me.lbl_ShareRow23 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow23)
+        Me.lbl_ShareRow24 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow24)
+        Me.lbl_ShareRow25 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow25)
+        Me.lbl_ShareRow26 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow26)
+        Me.lbl_ShareRow27 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow27)
+        Me.lbl_ShareRow28 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow28)
+        Me.lbl_ShareRow29 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow29)
+        Me.lbl_ShareRow30 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow30)
+        Me.lbl_ShareRow31 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow31)
+        Me.lbl_ShareCol6 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol6)
+        Me.lbl_ShareCol7 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol7)
+        Me.lbl_ShareRow32 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow32)
+        Me.lbl_ShareCol8 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol8)
+        Me.txt_CY_Director_Male_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CY_Director_Male_Name)
+        Me.lbl_HoldRow1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldRow1)
+        Me.lbl_HoldCol1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldCol1)
+        Me.lbl_HoldRow2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldRow2)
+        Me.lbl_HoldRow3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldRow3)
+        Me.lbl_HoldCol2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldCol2)
+        Me.txt_PY_Director_Female = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PY_Director_Female)
+        Me.lbl_HoldCol3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldCol3)
+        Me.lbl_HoldCol4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_HoldCol4)
+        Me.lbl_ChangeRow1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow1)
+        Me.lbl_ChangeCol01 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol01)
+        Me.lbl_ChangeCol02 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol02)
+        Me.lbl_ChangeCol03 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol03)
+        Me.lbl_ChangeCol04 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol04)
+        Me.lbl_ChangeCol05 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol05)
+        Me.lbl_ChangeCol06 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol06)
+        Me.lbl_ChangeCol07 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol07)
+        Me.lbl_ChangeCol08 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol08)
+        Me.lbl_ChangeCol09 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol09)
+        Me.lbl_ChangeCol10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol10)
+        Me.lbl_ChangeCol11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeCol11)
+        Me.lbl_ChangeRow2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow2)
+        Me.lbl_ChangeRow3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow3)
+        Me.lbl_ChangeRow4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow4)
+        Me.txt_CY_Common_Stock_Nominal_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CY_Common_Stock_Nominal_Value)
+        Me.txt_On_Demand_Form = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_On_Demand_Form)
+        Me.lbl_ChangeRow5 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow5)
+        Me.txt_OCL_Business_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_OCL_Business_Name)
+        Me.lbl_ChangeRow6 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ChangeRow6)
+        Me.txt_PY_Common_Stock_Nominal_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PY_Common_Stock_Nominal_Value)
+        Me.lbl_ShareRow04 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow04)
+        Me.lbl_ShareRow05 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow05)
+        Me.lbl_ShareRow06 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow06)
+        Me.lbl_ShareRow07 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow07)
+        Me.lbl_ShareRow08 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow08)
+        Me.lbl_ShareRow10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow10)
+        Me.lbl_ShareCol2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol2)
+        Me.lbl_ShareCol3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareCol3)
+        Me.lbl_ShareRow16 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_ShareRow16)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents txtOtherHolding03_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding04_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding05_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding06_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding07_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding08_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding09_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding10_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding11_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding01_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHolding02_twe As WebControl.WebTextBox
+    Friend WithEvents txtOtherHoldingTotal As WebControl.WebTextBox
+    Friend WithEvents txtAssociatesofpromotershareheld_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtOthererelativesofpromotershareheld_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtAnyotherinterestingroup_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtOthersamegroup_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtCentralGovt_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtStateGovt_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtBankFinancialInst_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtInsuranceCompanies_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtForeignInstitutional_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtForeignstockexchanges_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtDirectorRelative_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtSubsidiariesofpromotershareheld_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtNoofsharestakenallothershareholders_CY As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem02_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem03_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem04_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem05_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem06_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem07_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem08_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem09_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem10_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem11_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem12_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem14_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationItem01_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtReconciliationofnumberofsharesatbeginningandatthe_CY As WebControl.WebTextBox
+    Friend WithEvents txtAssociatesofpromotershareheld_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtOthererelativesofpromotershareheld_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtAnyotherinterestingroup_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtOthersamegroup_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtCentralGovt_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtStateGovt_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtBankFinancialInst_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtInsuranceCompanies_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtForeignInstitutional_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtForeignstockexchanges_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtDirectorRelative_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtSubsidiariesofpromotershareheld_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtNoofsharestakenallothershareholders_PY As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding03_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding04_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding05_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding06_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding07_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding08_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding09_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding10_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding11_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding12_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding01_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtNoofsharesheldbypromoters_PY As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding02_PY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding03_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding04_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding05_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding06_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding07_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding08_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding09_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding10_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding11_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding01_CY_twe As WebControl.WebTextBox
+    Friend WithEvents txtNoofsharesheldbypromoters_CY As WebControl.WebTextBox
+    Friend WithEvents txtPromoterHolding02_CY_twe As WebControl.WebTextBox
+    Friend WithEvents GupTitleMarkedDolTxt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesOther1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleBackDolMarTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitleTotalClsDate3Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleTotalClsDate1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleTotalClsDate2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleSharesListedHC1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleAbsDolDateCount1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitle2a As WebControl.WebTextBox
+    Friend WithEvents GupTitleNoOfHoldingsDollTxt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesOther2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitle4 As WebControl.WebTextBox
+    Friend WithEvents GupTitle1 As WebControl.WebTextBox
+    Friend WithEvents GupTitleDivTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitleDolTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitleBackDolTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitlePercTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitleAbsDolDateCount2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB01Txt As WebControl.WebTextBox
+    Friend WithEvents GupHeader1Txt As WebControl.WebTextBox
+    Friend WithEvents GupHeader2Txt As WebControl.WebTextBox
+    Friend WithEvents GupHeader3Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesB1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB02Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB03Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB04Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB05Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB06Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB07Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB08Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB09Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB10Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB11Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB12Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB13Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB14Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB15Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesB2Txt As WebControl.WebTextBox
+    Friend WithEvents GupFromTxt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesB3Txt As WebControl.WebTextBox
+    Friend WithEvents GupToTxt As WebControl.WebTextBox
+    Friend WithEvents GupTitleB16Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesB4Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleC1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesC1Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleC2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleC3Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesC2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesC3Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD1Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD01Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD02Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD03Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD04Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD05Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD06Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD07Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalListedHkTxt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD08Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD09Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD10Txt As WebControl.WebTextBox
+    Friend WithEvents GupColumnD11Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD2Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD3Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD4Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD5Txt As WebControl.WebTextBox
+    Friend WithEvents GupTitleD6Txt As WebControl.WebTextBox
+    Friend WithEvents GupTotalSharesHkTxt As WebControl.WebTextBox
+    Friend WithEvents lbl_ShareRow09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow13 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow17 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Info1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Info2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Info3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow18 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow21 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow22 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow23 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow24 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow25 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow27 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow28 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow29 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow30 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow31 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol7 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow32 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol8 As System.Windows.Forms.Label
+    Friend WithEvents txt_CY_Director_Male_Name As WebControl.WebTextBox
+    Friend WithEvents lbl_HoldRow1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_HoldCol1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_HoldRow2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_HoldRow3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_HoldCol2 As System.Windows.Forms.Label
+    Friend WithEvents txt_PY_Director_Female As WebControl.WebTextBox
+    Friend WithEvents lbl_HoldCol3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_HoldCol4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeRow1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol01 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol02 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol03 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol04 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol05 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol06 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol07 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol08 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeCol11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeRow2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeRow3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ChangeRow4 As System.Windows.Forms.Label
+    Friend WithEvents txt_CY_Common_Stock_Nominal_Value As WebControl.WebTextBox
+    Friend WithEvents txt_On_Demand_Form As WebControl.WebTextBox
+    Friend WithEvents lbl_ChangeRow5 As System.Windows.Forms.Label
+    Friend WithEvents txt_OCL_Business_Name As WebControl.WebTextBox
+    Friend WithEvents lbl_ChangeRow6 As System.Windows.Forms.Label
+    Friend WithEvents txt_PY_Common_Stock_Nominal_Value As WebControl.WebTextBox
+    Friend WithEvents lbl_ShareRow04 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow05 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow06 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow07 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow08 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareCol3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ShareRow16 As System.Windows.Forms.Label
 End Class

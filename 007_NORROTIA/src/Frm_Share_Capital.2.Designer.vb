@@ -1748,6 +1748,165 @@ Partial Class Frm_Share_Capital
         Me.Controls.Add(Me.txtR11C2)
         Me.txtR11C3 = New System.Windows.Forms.TextBox()
         Me.Controls.Add(Me.txtR11C3)
+        Me.tbxOtherParticipation_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxOtherParticipation_Value)
+        Me.tbxExtendOfParticipation_Share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxExtendOfParticipation_Share)
+        Me.tbxincreasereduce_Sum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxincreasereduce_Sum)
+        Me.tbxCurrencyDifference_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxCurrencyDifference_Value)
+        Me.tbxOtherInternalBudget_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxOtherInternalBudget_Value)
+        Me.tbxProfitCurrentYearUnallocated_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxProfitCurrentYearUnallocated_Value)
+        Me.tbxProfitPreviousYearUnallocated_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxProfitPreviousYearUnallocated_Value)
+        Me.tbxPaidUpCapital_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxPaidUpCapital_Value)
+        Me.tbxShareRedeemableConvertible_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxShareRedeemableConvertible_Value)
+        Me.tbxeQuarterEnd_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_Total)
+        Me.tbxeQuarterEnd_ExtendOfParticipation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_ExtendOfParticipation)
+        Me.tbxeQuarterEnd_Sum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_Sum)
+        Me.tbxeQuarterEnd_CurrencyDifference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_CurrencyDifference)
+        Me.tbxeQuarterEnd_OtherInternalBudget = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_OtherInternalBudget)
+        Me.tbxeQuarterEnd_SecretProfit = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_SecretProfit)
+        Me.tbxeQuarterEnd_ = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_)
+        Me.tbxeQuarterEnd_Share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_Share)
+        Me.tbxeQuarterEnd_Premium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxeQuarterEnd_Premium)
+        Me.tbxpreviousquarterend_Premium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_Premium)
+        Me.tbxpreviousquarterend_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_Total)
+        Me.tbxpreviousquarterend_ExtendOfParticipation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_ExtendOfParticipation)
+        Me.tbxpreviousquarterend_Sum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_Sum)
+        Me.tbxpreviousquarterend_CurrencyDifference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_CurrencyDifference)
+        Me.tbxpreviousquarterend_OtherInternalBudget = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_OtherInternalBudget)
+        Me.tbxpreviousquarterend_SecretProfi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_SecretProfi)
+        Me.tbxpreviousquarterend_ = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_)
+        Me.tbxpreviousquarterend_Share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend_Share)
+        Me.TextBox134 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox134)
+        Me.TextBox209 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox209)
+        Me.TextBox25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox25)
+        Me.TextBox26 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox26)
+        Me.TextBox135 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox135)
+        Me.TextBox215 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox215)
+        Me.TextBox214 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox214)
+        Me.TextBox55 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox55)
+        Me.TextBox161 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox161)
+        Me.TextBox192 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox192)
+        Me.__n0dcf836e8c7001d0faf4a4b2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n0dcf836e8c7001d0faf4a4b2)
+        Me.__n7306c1520838bd3b312946c6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7306c1520838bd3b312946c6)
+        Me.__nf67213595624d183689a4109 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf67213595624d183689a4109)
+        Me.__n67399f7b7b578ddfb367d6e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n67399f7b7b578ddfb367d6e7)
+        Me.__nc42522128b49193de8cd45d8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc42522128b49193de8cd45d8)
+        Me.__n53bd9133146631a2a2a89188 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n53bd9133146631a2a2a89188)
+        Me.__n83cc0c779806c41457a9e876 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n83cc0c779806c41457a9e876)
+        Me.__n3c71c1a61228bd976f7a3e0f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3c71c1a61228bd976f7a3e0f)
+        Me.__nce43ee4403938454977cd110 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nce43ee4403938454977cd110)
+        Me.__nca48add3f02da5be26aadd79 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nca48add3f02da5be26aadd79)
+        Me.CVariable_rate_Capital_contingent__Shares__TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CVariable_rate_Capital_contingent__Shares__TextBox)
+        Me.CShare_premiums_TextBox_Less = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CShare_premiums_TextBox_Less)
+        Me.CVariable_rate_loan_stock_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CVariable_rate_loan_stock_TextBox)
+        Me.Total___Camp201TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Total___Camp201TextBox)
+        Me.sptable = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.sptable)
+        Me.tab = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tab)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents tbxOtherParticipation_Value As WebControl.WebTextBox
+    Friend WithEvents tbxExtendOfParticipation_Share As WebControl.WebTextBox
+    Friend WithEvents tbxincreasereduce_Sum As WebControl.WebTextBox
+    Friend WithEvents tbxCurrencyDifference_Value As WebControl.WebTextBox
+    Friend WithEvents tbxOtherInternalBudget_Value As WebControl.WebTextBox
+    Friend WithEvents tbxProfitCurrentYearUnallocated_Value As WebControl.WebTextBox
+    Friend WithEvents tbxProfitPreviousYearUnallocated_Value As WebControl.WebTextBox
+    Friend WithEvents tbxPaidUpCapital_Value As WebControl.WebTextBox
+    Friend WithEvents tbxShareRedeemableConvertible_Value As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_Total As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_ExtendOfParticipation As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_Sum As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_CurrencyDifference As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_OtherInternalBudget As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_SecretProfit As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_ As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_Share As WebControl.WebTextBox
+    Friend WithEvents tbxeQuarterEnd_Premium As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_Premium As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_Total As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_ExtendOfParticipation As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_Sum As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_CurrencyDifference As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_OtherInternalBudget As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_SecretProfi As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_ As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend_Share As WebControl.WebTextBox
+    Friend WithEvents TextBox134 As WebControl.WebTextBox
+    Friend WithEvents TextBox209 As WebControl.WebTextBox
+    Friend WithEvents TextBox25 As WebControl.WebTextBox
+    Friend WithEvents TextBox26 As WebControl.WebTextBox
+    Friend WithEvents TextBox135 As WebControl.WebTextBox
+    Friend WithEvents TextBox215 As WebControl.WebTextBox
+    Friend WithEvents TextBox214 As WebControl.WebTextBox
+    Friend WithEvents TextBox55 As WebControl.WebTextBox
+    Friend WithEvents TextBox161 As WebControl.WebTextBox
+    Friend WithEvents TextBox192 As WebControl.WebTextBox
+    Friend WithEvents __n0dcf836e8c7001d0faf4a4b2 As WebControl.WebTextBox
+    Friend WithEvents __n7306c1520838bd3b312946c6 As WebControl.WebTextBox
+    Friend WithEvents __nf67213595624d183689a4109 As WebControl.WebTextBox
+    Friend WithEvents __n67399f7b7b578ddfb367d6e7 As WebControl.WebTextBox
+    Friend WithEvents __nc42522128b49193de8cd45d8 As WebControl.WebTextBox
+    Friend WithEvents __n53bd9133146631a2a2a89188 As WebControl.WebTextBox
+    Friend WithEvents __n83cc0c779806c41457a9e876 As WebControl.WebTextBox
+    Friend WithEvents __n3c71c1a61228bd976f7a3e0f As WebControl.WebTextBox
+    Friend WithEvents __nce43ee4403938454977cd110 As WebControl.WebTextBox
+    Friend WithEvents __nca48add3f02da5be26aadd79 As WebControl.WebTextBox
+    Friend WithEvents CVariable_rate_Capital_contingent__Shares__TextBox As WebControl.WebTextBox
+    Friend WithEvents CShare_premiums_TextBox_Less As WebControl.WebTextBox
+    Friend WithEvents CVariable_rate_loan_stock_TextBox As WebControl.WebTextBox
+    Friend WithEvents Total___Camp201TextBox As WebControl.WebTextBox
+    Friend WithEvents sptable As AxOWC11.AxSpreadsheet
+    Friend WithEvents tab As System.Windows.Forms.TabControl
 End Class

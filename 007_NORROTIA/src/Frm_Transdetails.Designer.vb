@@ -1436,6 +1436,114 @@ Partial Class Frm_Transdetails
         Me.Controls.Add(Me.btn_trans)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
+        Me.Combo_trnVal_crncy_cd = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Combo_trnVal_crncy_cd)
+        Me.ger = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ger)
+        Me.TEXT_trdt_exec_shr_prc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_exec_shr_prc)
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label2)
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label4)
+        Me.label_Price = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_Price)
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label39)
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label40)
+        Me.WebCombo1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo1)
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label41)
+        Me.TEXT_trdt_const_fio_ser_nb = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_const_fio_ser_nb)
+        Me.btnClose = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnClose)
+        Me.btnRprt1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnRprt1)
+        Me.btnRprt2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnRprt2)
+        Me.ValueGroup = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ValueGroup)
+        Me.lblHeading = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblHeading)
+        Me.BookGroup = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.BookGroup)
+        Me.groupbxCshflw = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.groupbxCshflw)
+        Me.label_const_num = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_const_num)
+        Me.DTP_VALU_TRDT_VALU_DT = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP_VALU_TRDT_VALU_DT)
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label6)
+        Me.TEXT_VAL_UNIT = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_VAL_UNIT)
+        Me.label_const_date = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_const_date)
+        Me.DTP_expi_dt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP_expi_dt)
+        Me.label_const_office = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_const_office)
+        Me.TEXT_trdt_const_fio_ser_txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_const_fio_ser_txt)
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label9)
+        Me.TEXT_txtOrg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_txtOrg)
+        Me.Combo_trnTyp_base_ctgy_typ_cd = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Combo_trnTyp_base_ctgy_typ_cd)
+        Me.DTP_trdt_move_instr_dt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP_trdt_move_instr_dt)
+        Me.txtDsc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDsc)
+        Me.labelTrnSubType = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.labelTrnSubType)
+        Me.cmbTrnSubType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrnSubType)
+        Me.TEXT_trdt_sgn_incm_tx_flg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_sgn_incm_tx_flg)
+        Me.TEXT_cash_val = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_cash_val)
+        Me.label_cash_value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_cash_value)
+        Me.label_Price_value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_Price_value)
+        Me.label_no_of = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_no_of)
+        Me.label_transaction_datr = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_transaction_datr)
+        Me.TEXT_trdt_id = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_id)
+        Me.TEXT_trdt_bk_val = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_trdt_bk_val)
+        Me.DTP_trdt_md_dt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP_trdt_md_dt)
+        Me.TEXT_txtInfUSD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_txtInfUSD)
+        Me.TEXT_txtCrrPrcUSD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TEXT_txtCrrPrcUSD)
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label18)
+        Me.label_maturity_date = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_maturity_date)
+        Me.label_Book_value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_Book_value)
+        Me.label_csh_flg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_csh_flg)
+        Me.rdbtnTPLT = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdbtnTPLT)
+        Me.rdbtnToday = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdbtnToday)
+        Me.comboBase = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.comboBase)
+        Me.cboBase = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboBase)
+        Me.label_rate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label_rate)
+        Me.dtpRate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpRate)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1460,4 +1568,58 @@ Partial Class Frm_Transdetails
     Friend WithEvents btnhistory As System.Windows.Forms.Button
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Combo_trnVal_crncy_cd As WebControl.WebCombo
+    Friend WithEvents ger As WebControl.WebTextBox
+    Friend WithEvents TEXT_trdt_exec_shr_prc As WebControl.WebTextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents label_Price As WebControl.WebTextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents WebCombo1 As WebControl.WebCombo
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents TEXT_trdt_const_fio_ser_nb As WebControl.WebTextBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnRprt1 As System.Windows.Forms.Button
+    Friend WithEvents btnRprt2 As System.Windows.Forms.Button
+    Friend WithEvents ValueGroup As WebControl.WebTextBox
+    Friend WithEvents lblHeading As System.Windows.Forms.Label
+    Friend WithEvents BookGroup As WebControl.WebTextBox
+    Friend WithEvents groupbxCshflw As WebControl.WebTextBox
+    Friend WithEvents label_const_num As WebControl.WebTextBox
+    Friend WithEvents DTP_VALU_TRDT_VALU_DT As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TEXT_VAL_UNIT As WebControl.WebTextBox
+    Friend WithEvents label_const_date As WebControl.WebTextBox
+    Friend WithEvents DTP_expi_dt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents label_const_office As WebControl.WebTextBox
+    Friend WithEvents TEXT_trdt_const_fio_ser_txt As WebControl.WebTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TEXT_txtOrg As WebControl.WebTextBox
+    Friend WithEvents Combo_trnTyp_base_ctgy_typ_cd As WebControl.WebCombo
+    Friend WithEvents DTP_trdt_move_instr_dt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtDsc As WebControl.WebTextBox
+    Friend WithEvents labelTrnSubType As WebControl.WebTextBox
+    Friend WithEvents cmbTrnSubType As WebControl.WebCombo
+    Friend WithEvents TEXT_trdt_sgn_incm_tx_flg As WebControl.WebTextBox
+    Friend WithEvents TEXT_cash_val As WebControl.WebTextBox
+    Friend WithEvents label_cash_value As WebControl.WebTextBox
+    Friend WithEvents label_Price_value As WebControl.WebTextBox
+    Friend WithEvents label_no_of As WebControl.WebTextBox
+    Friend WithEvents label_transaction_datr As WebControl.WebTextBox
+    Friend WithEvents TEXT_trdt_id As WebControl.WebTextBox
+    Friend WithEvents TEXT_trdt_bk_val As WebControl.WebTextBox
+    Friend WithEvents DTP_trdt_md_dt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TEXT_txtInfUSD As WebControl.WebTextBox
+    Friend WithEvents TEXT_txtCrrPrcUSD As WebControl.WebTextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents label_maturity_date As WebControl.WebTextBox
+    Friend WithEvents label_Book_value As WebControl.WebTextBox
+    Friend WithEvents label_csh_flg As WebControl.WebTextBox
+    Friend WithEvents rdbtnTPLT As WebControl.WebCheckBox
+    Friend WithEvents rdbtnToday As WebControl.WebCheckBox
+    Friend WithEvents comboBase As WebControl.WebTextBox
+    Friend WithEvents cboBase As WebControl.WebCombo
+    Friend WithEvents label_rate As WebControl.WebTextBox
+    Friend WithEvents dtpRate As System.Windows.Forms.DateTimePicker
 End Class

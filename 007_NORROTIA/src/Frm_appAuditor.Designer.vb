@@ -238,6 +238,8 @@ Partial Class Frm_appAuditor
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.tempwcm = New WebControl.WebCombo()
         Me.Controls.Add(Me.tempwcm)
+        Me.tempwcm = New WebControl.WebCombo()
+        Me.Controls.Add(Me.tempwcm)
         Me.ResumeLayout(False)
 
     End Sub
@@ -255,4 +257,5 @@ Partial Class Frm_appAuditor
     Friend WithEvents rbn_PDF As System.Windows.Forms.RadioButton
     Friend WithEvents rbn_word As System.Windows.Forms.RadioButton
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents tempwcm As WebControl.WebCombo
 End Class

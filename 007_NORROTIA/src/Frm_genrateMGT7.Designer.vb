@@ -2874,6 +2874,46 @@ Partial Class Frm_genrateMGT7
         Me.Controls.Add(Me.btn_Previousfrm)
         Me.btn_UplTemp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_UplTemp)
+        Me.XSh_Caf = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.XSh_Caf)
+        Me.Xsh_Caf_n1 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.Xsh_Caf_n1)
+        Me.XSh_Caf_n2 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.XSh_Caf_n2)
+        Me.DataGridView3 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView3)
+        Me.DataGridView4 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView4)
+        Me.DataGridView16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.DataGridView16)
+        Me.DataGridView17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.DataGridView17)
+        Me.DataGridView18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.DataGridView18)
+        Me.DvSE = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DvSE)
+        Me.Dgvbs_ownership = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.Dgvbs_ownership)
+        Me.dg_detailofcomplnc = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.dg_detailofcomplnc)
+        Me.txtCIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCIN)
+        Me.TextBox9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox9)
+        Me.TextBox10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox10)
+        Me.grp_members = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_members)
+        Me.chk_copyOfResolution = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_copyOfResolution)
+        Me.txt_copyOfResolution = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_copyOfResolution)
+        Me.txt_PrefixMore = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PrefixMore)
+        Me.chk_copy = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_copy)
+        Me.txt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -3088,4 +3128,24 @@ Partial Class Frm_genrateMGT7
     Friend WithEvents chk_notFromHere As System.Windows.Forms.CheckBox
     Friend WithEvents TextBox32 As WebControl.WebTextBox
     Friend WithEvents bgwModelSheet As System.ComponentModel.BackgroundWorker
+    Friend WithEvents XSh_Caf As AxOWC11.AxSpreadsheet
+    Friend WithEvents Xsh_Caf_n1 As AxOWC11.AxSpreadsheet
+    Friend WithEvents XSh_Caf_n2 As AxOWC11.AxSpreadsheet
+    Friend WithEvents DataGridView3 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents DataGridView4 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents DataGridView16 As WebControl.WebTextBox
+    Friend WithEvents DataGridView17 As WebControl.WebTextBox
+    Friend WithEvents DataGridView18 As WebControl.WebTextBox
+    Friend WithEvents DvSE As GenericDataGridView.GenericDataGridView
+    Friend WithEvents Dgvbs_ownership As GenericDataGridView.GenericDataGridView
+    Friend WithEvents dg_detailofcomplnc As AxOWC11.AxSpreadsheet
+    Friend WithEvents txtCIN As WebControl.WebTextBox
+    Friend WithEvents TextBox9 As WebControl.WebTextBox
+    Friend WithEvents TextBox10 As WebControl.WebTextBox
+    Friend WithEvents grp_members As System.Windows.Forms.GroupBox
+    Friend WithEvents chk_copyOfResolution As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_copyOfResolution As WebControl.WebTextBox
+    Friend WithEvents txt_PrefixMore As WebControl.WebTextBox
+    Friend WithEvents chk_copy As System.Windows.Forms.CheckBox
+    Friend WithEvents txt As WebControl.WebTextBox
 End Class

@@ -2543,9 +2543,23 @@ Partial Class MdiMain
         Me.MdiMenuStrip.PerformLayout()
         ' The form's layout resumes without an immediate pass. The following PerformLayout applies
         ' the docking of the strip and the fill panel together once every property is set.
+        Me.DesignProfitandLossToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.DesignProfitandLossToolStripMenuItem)
+        Me.btnMgtComplaie = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnMgtComplaie)
+        Me.MnuitmNetWrth = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.MnuitmNetWrth)
+        Me.pmAuthPM = New System.Windows.Forms.ToolStripMenuItem()
+        Me.frm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.frm)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
+    Friend WithEvents DesignProfitandLossToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents btnMgtComplaie As System.Windows.Forms.Button
+    Friend WithEvents MnuitmNetWrth As WebControl.WebTextBox
+    Friend WithEvents pmAuthPM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents frm As WebControl.WebTextBox
 End Class

@@ -652,4 +652,105 @@ Partial Public Class MdiMain
     Friend WithEvents CompanyauditorreportMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MCA21FormMGT_14 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OtherFormMenuItem As System.Windows.Forms.ToolStripMenuItem
+    ' The screens this window opens, kept between clicks so a click reuses a live one.
+    Private frmCompany As Frm_CompanyMas
+    Private frmRegister_SH_2 As Register_SH_2
+    Private frmFrmSHExealReport As FrmSHExealReport
+    Private frmFormCHG7 As FormCHG7
+    Private frmFrmCHGExcel As FrmCHGExcel
+    Private frmForm_MBP As Form_MBP
+    Private frmFrm_MBPExcel1 As Frm_MBPExcel1
+    Private frmRegisterMBP_3 As RegisterMBP_3
+    Private frmFrmMBP_3Excel As FrmMBP_3Excel
+    Private frmFormSH_6 As FormSH_6
+    Private frmFormSH_6_Excel As FormSH_6_Excel
+    Private frmFormSH_10 As FormSH_10
+    Private frmFormSHEX_10 As FormSHEX_10
+    Private frmFormSH_3 As FormSH_3
+    Private frmFormSH_3Excel As FormSH_3Excel
+    Private FrmCompanyMas As Frm_CompanyMas
+    Private frmDocumentWord As frmWrdAutomation
+    Private OBJcomp As Frm_CompanyMas
+    Private frmAuditor As Frm_AuditorMaster
+    Private Frmrestore As Object ' holds frm_restoredataBase or Frm_RestoreDeleteComp (the pieces spell it Frmrestore and frmRestore)
+    Private FrmGenerateXml As frm_GenerateXml
+    Private FrmSubsidiaryNew As frm_SubsidiaryNew
+    Private frmSubsdairy As frm_Subsidiary
+    Private frmDirList As FrmDirectorList
+    Private frmNewFinanceEntry As frm_FinancialTaggingAOC4
+    Private frmFinancialTag As frm_FinancialTagging
+    Private frmDetailwrtCmply As frm_DetailswrtCompanies
+    Private frmf23AC As frm_FinancialParameters_23ACA
+    Private DProfitLoss As frm_DetailedProfitLoss
+    Private vtz As frm_FinancialTaggingAOC4
+    Private vrg As frm_FinancialTagging
+    Private vum As frm_AuthorisedCapital
+    Private vup As frm_issuedcaptial
+    Private vuq As frm_PaidUpShareCapital
+    Private vus As frm_ShareApplicationMaster_NewOrUpdate
+    Private vur As frm_ShareApplicationMaster
+    Private vuv As frm_ShareAllotmentList
+    Private vuu As frm_ShareAllotment
+    Private vuw As frm_LedgerFolio
+    Private vux As frm_SharePaymentDetail
+    Private vuy As Frm_Transdetails
+    Private vva As frm_DetlSpecBnkNotes
+    Private frmFinParameter As frm_FinParameter
+    Private frmCertList As frm_CertList
+    Private frmAccountType As frm_AccountType
+    Private frmFORM66 As frm_FORM66
+    Private frmCapitalStructure As frm_CapitalStructure
+    Private frmEquityShareBreakup As frm_EquityShareBreakup
+    Private frmXMLGen20B As frm_XMLGen20B
+    Private frmAudtComments As AudtComments
+    Private frmDBBackup As WMCASRV.frm_DBBackup
+    Private frmGenerateXML23ACA As frm_GenerateXML23ACA
+    Private FrmDeleteComp As Frm_DeleteComp
+    Private DPT3Frm As FORMDPT_3
+    Private frmRegisterMBP_4 As RegisterMBP_4
+    Private frmFormRegister As FormRegister
+    Private frmRegisterKmp_Ex As RegisterKmp_Ex
+    Private frm_ShareCapital_form As frm_ShareCapital
+    Private FrmDetailswrtCompaniesNew As frm_DetailswrtCompaniesNew
+    Private frm_FinancialParameters_23ACA_Form As frm_FinancialParameters_23ACA
+    Private frm_DetailedProfitLoss_Form As frm_DetailedProfitLoss
+    Private GenerateXmlNewFrm As frm_GenerateXmlNew
+    Private formaoc4form As formAOC4
+    Private FrmShare_Capital As Frm_Share_Capital
+    Private FrmShareHolding As Frm_ShareHolding
+    Private GenerateXML23ACAFrm As frm_GenerateXML23ACANew
+    Private FrmAdditionaldetails As Additionaldetails
+    Private FrmGenerateMGT7 As Frm_genrateMGT7
+    Private FrmDebenturesTransfer As DebenturesTransfer
+    Private FrmDirectorMas As Frm_DirectorMas
+    Private FormINC_29_Form As FormINC_29
+    Private FormINC29Capitalstruct_Form As FormINC29Capitalstruct
+    Private FormINC29Nomnation_Form As FormINC29Nomnation
+    Private FormINC29ParposedName_Form As FormINC29ParposedName
+    Private FrmNonIndividual_Form As FrmNonIndividual
+    Private FormNoINC_Form As FormNoINC
+    Private Frmregdir__Form As Frmregdir
+    Private FrmTelecom_MGT15_16 As FormMGT_15vb
+    Private frmAdminPwd As frm_AdminPwd
+    Private fb_form23 As frm_Form23
+    Private fb_GNL2 As frm_FormGNL2
+    Private fbfrm1A As frm_Form1A
+    Private FrmADT1 As FormADT_1
+    Private fb_form8 As frm_Form8
+    Private boardmeetingfrm As Frm_BoaeMeeting
+    Private frm_Form2_Form As frm_Form2
+    Private vvb As frm_CompMasterList
+    Private fb_MBP1 As frm_FormMBP1
+    Private fb_form17 As frm_Form17
+    Private fb_GNL3 As frm_FormGNL3
+    Private fb_frm32 As frm_Form32
+    Private fb_form5 As frm_Form5
+    Private CommiteemasFrm As Frm_CommiteeMaster
+    Private frm_OpenDlg As frm_OpenDialog
+    ' The capital screens name the MDI parent vqv; it is this window.
+    Private ReadOnly Property vqv As MdiMain
+        Get
+            Return Me
+        End Get
+    End Property
 End Class

@@ -998,6 +998,10 @@ Partial Class RegisterMBP_4
         Me.DataGridViewTextBoxColumn15 = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.CmbAuditorName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Repayableafter = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Controls.Add(Me.Column8)
+        Me.txtDateFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.txtDateFrom)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1071,4 +1075,6 @@ Partial Class RegisterMBP_4
     Friend WithEvents btn_4_delete As System.Windows.Forms.Button
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents tbtn_reportview As System.Windows.Forms.Button
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtDateFrom As System.Windows.Forms.DateTimePicker
 End Class

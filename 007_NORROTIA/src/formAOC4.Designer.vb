@@ -1982,6 +1982,34 @@ Partial Class formAOC4
         Me.Controls.Add(Me.Txt_othsefy)
         Me.lbl_othSpecify = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_othSpecify)
+        Me.exlOpr1 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.exlOpr1)
+        Me.exlOpr2 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.exlOpr2)
+        Me.wbBukBu = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.wbBukBu)
+        Me.wbBukBu2 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.wbBukBu2)
+        Me.__nc8375c97ff4de7ffd388c9d4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc8375c97ff4de7ffd388c9d4)
+        Me.__ne707bb0255363ce4af4d59c8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne707bb0255363ce4af4d59c8)
+        Me.__nf5ced90fd1be73a76a863237 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf5ced90fd1be73a76a863237)
+        Me.__nddc33e37775dda87f02e504e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nddc33e37775dda87f02e504e)
+        Me.__n332078622e9d44ebffd2e1df = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n332078622e9d44ebffd2e1df)
+        Me.__n3ff9292ba5f21031dff50cc2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3ff9292ba5f21031dff50cc2)
+        Me.__nbd3dd7a61e34584edd374ac1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbd3dd7a61e34584edd374ac1)
+        Me.__nffe679bb831c95b67dc17819 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.__nffe679bb831c95b67dc17819)
+        Me.__nab897fbdedfa502b2d839b6a = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.__nab897fbdedfa502b2d839b6a)
+        Me.__ndc0e9c3658a1a3ed1ec94274 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -2115,4 +2143,18 @@ Partial Class formAOC4
     Friend WithEvents __nbd4fc42a21f1f860a1030e6e As WebControl.WebTextBox
     Friend WithEvents oSpreadsheet1 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
     Friend WithEvents oSpreadsheet2 As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents exlOpr1 As AxOWC11.AxSpreadsheet
+    Friend WithEvents exlOpr2 As AxOWC11.AxSpreadsheet
+    Friend WithEvents wbBukBu As AxOWC11.AxSpreadsheet
+    Friend WithEvents wbBukBu2 As AxOWC11.AxSpreadsheet
+    Friend WithEvents __nc8375c97ff4de7ffd388c9d4 As WebControl.WebTextBox
+    Friend WithEvents __ne707bb0255363ce4af4d59c8 As WebControl.WebTextBox
+    Friend WithEvents __nf5ced90fd1be73a76a863237 As WebControl.WebTextBox
+    Friend WithEvents __nddc33e37775dda87f02e504e As WebControl.WebTextBox
+    Friend WithEvents __n332078622e9d44ebffd2e1df As WebControl.WebTextBox
+    Friend WithEvents __n3ff9292ba5f21031dff50cc2 As WebControl.WebTextBox
+    Friend WithEvents __nbd3dd7a61e34584edd374ac1 As WebControl.WebTextBox
+    Friend WithEvents __nffe679bb831c95b67dc17819 As AxOWC11.AxSpreadsheet
+    Friend WithEvents __nab897fbdedfa502b2d839b6a As AxOWC11.AxSpreadsheet
+    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As AxOWC11.AxSpreadsheet
 End Class

@@ -238,6 +238,10 @@ Partial Class frm_ACCADT
         Me.Controls.Add(Me.cobtext)
         Me.Tempvalue2 = New WebControl.WebCombo()
         Me.Controls.Add(Me.Tempvalue2)
+        Me.cobtext = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cobtext)
+        Me.Tempvalue2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Tempvalue2)
         Me.ResumeLayout(False)
 
     End Sub
@@ -255,4 +259,6 @@ Partial Class frm_ACCADT
     Friend WithEvents rbn_PDF As System.Windows.Forms.RadioButton
     Friend WithEvents rbn_word As System.Windows.Forms.RadioButton
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents cobtext As WebControl.WebCombo
+    Friend WithEvents Tempvalue2 As WebControl.WebTextBox
 End Class

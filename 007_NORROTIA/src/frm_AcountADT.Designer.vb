@@ -244,6 +244,14 @@ Partial Class frm_AcountADT
         Me.Controls.Add(Me.dtp)
         Me.wbcmbdt = New WebControl.WebCombo()
         Me.Controls.Add(Me.wbcmbdt)
+        Me.txt = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt)
+        Me.wbcmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wbcmb)
+        Me.dtp = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp)
+        Me.wbcmbdt = New WebControl.WebCombo()
+        Me.Controls.Add(Me.wbcmbdt)
         Me.ResumeLayout(False)
 
     End Sub
@@ -261,4 +269,8 @@ Partial Class frm_AcountADT
     Friend WithEvents rbn_PDF As System.Windows.Forms.RadioButton
     Friend WithEvents rbn_word As System.Windows.Forms.RadioButton
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents txt As System.Windows.Forms.TextBox
+    Friend WithEvents wbcmb As WebControl.WebCombo
+    Friend WithEvents dtp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents wbcmbdt As WebControl.WebCombo
 End Class

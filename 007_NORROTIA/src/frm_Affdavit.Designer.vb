@@ -240,6 +240,10 @@ Partial Class frm_Affdavit
         Me.Controls.Add(Me.txtbox)
         Me.s_Dtpicker = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.s_Dtpicker)
+        Me.txtbox = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtbox)
+        Me.s_Dtpicker = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.s_Dtpicker)
         Me.ResumeLayout(False)
 
     End Sub
@@ -257,4 +261,6 @@ Partial Class frm_Affdavit
     Friend WithEvents rbn_PDF As System.Windows.Forms.RadioButton
     Friend WithEvents rbn_word As System.Windows.Forms.RadioButton
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Friend WithEvents txtbox As System.Windows.Forms.TextBox
+    Friend WithEvents s_Dtpicker As System.Windows.Forms.DateTimePicker
 End Class

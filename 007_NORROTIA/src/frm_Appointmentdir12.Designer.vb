@@ -254,8 +254,20 @@ Partial Class frm_Appointmentdir12
         Me.Controls.Add(Me.cmbdata)
         Me.dtpdata = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtpdata)
+        Me.txtdata = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtdata)
+        Me.tmpcmb = New WebControl.WebCombo()
+        Me.Controls.Add(Me.tmpcmb)
+        Me.cmbdata = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbdata)
+        Me.dtpdata = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpdata)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents AxFramerControl1 As AxDSOFramer.AxFramerControl
+    Friend WithEvents txtdata As System.Windows.Forms.TextBox
+    Friend WithEvents tmpcmb As WebControl.WebCombo
+    Friend WithEvents cmbdata As WebControl.WebCombo
+    Friend WithEvents dtpdata As System.Windows.Forms.DateTimePicker
 End Class

@@ -1622,6 +1622,8 @@ Partial Class frm_BoardMeeting
         Me.Controls.Add(Me.Label21)
         Me.btn_video = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_video)
+        Me.DGBRDetails = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGBRDetails)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1733,4 +1735,5 @@ Partial Class frm_BoardMeeting
     Friend WithEvents btnResolMaster As System.Windows.Forms.Button
     Friend WithEvents chkselectall As System.Windows.Forms.CheckBox
     Friend WithEvents btn_mnually As System.Windows.Forms.Button
+    Friend WithEvents DGBRDetails As GenericDataGridView.GenericDataGridView
 End Class

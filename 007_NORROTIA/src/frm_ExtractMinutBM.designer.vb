@@ -1083,6 +1083,83 @@ Partial Class frm_ExtractMinutBM
         Me.Controls.Add(Me.lbl_dirName)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
+        Me.lblDesRegistro = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblDesRegistro)
+        Me.btnReport = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnReport)
+        Me.ButtonCerca = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButtonCerca)
+        Me.GrbEstremi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GrbEstremi)
+        Me.GBRicerca = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GBRicerca)
+        Me.GBSearchUtente = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GBSearchUtente)
+        Me.ButtonNuovaPratica = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButtonNuovaPratica)
+        Me.ButtonEliminaPratica = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.ButtonEliminaPratica)
+        Me.GBRigaTrovate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GBRigaTrovate)
+        Me.GB_DettaglioPratica = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GB_DettaglioPratica)
+        Me.lblOggetto = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblOggetto)
+        Me.cmbTipoRegistro = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTipoRegistro)
+        Me.dtCreazioneDal = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.dtCreazioneDal)
+        Me.lblIntervento = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblIntervento)
+        Me.dtCreazioneAl = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.dtCreazioneAl)
+        Me.DtCreazioneAl_Dal = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtCreazioneAl_Dal)
+        Me.dtCreazioneDt_al = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtCreazioneDt_al)
+        Me.lblAl = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblAl)
+        Me.lblDal = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblDal)
+        Me.txtDataInizioCreazione = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDataInizioCreazione)
+        Me.txtNrPratica = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNrPratica)
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label18)
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label21)
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label22)
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label23)
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label26)
+        Me.dtAssegnazioneDal = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtAssegnazioneDal)
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label27)
+        Me.DtAssegnazioneAl = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtAssegnazioneAl)
+        Me.LvwDati = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.LvwDati)
+        Me.btnAnnulla = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAnnulla)
+        Me.btnSalva = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnSalva)
+        Me.ChkConNote = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChkConNote)
+        Me.LvwFascicoli = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.LvwFascicoli)
+        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip()
+        Me.ToolStripMenuItemSeleziona = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ToolStripMenuItemSeleziona)
+        Me.ContextMenuStrip3 = New System.Windows.Forms.ContextMenuStrip()
+        Me.ToolStripMenuItemAzzera = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ToolStripMenuItemAzzera)
+        Me.btnEsporta = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnEsporta)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1090,4 +1167,44 @@ Partial Class frm_ExtractMinutBM
     Friend WithEvents lnkSupport As System.Windows.Forms.Button
     Friend WithEvents txtContoLantelix As WebControl.WebTextBox
     Friend WithEvents LvwNote As System.Windows.Forms.ListView
+    Friend WithEvents lblDesRegistro As System.Windows.Forms.Label
+    Friend WithEvents btnReport As System.Windows.Forms.Button
+    Friend WithEvents ButtonCerca As System.Windows.Forms.Button
+    Friend WithEvents GrbEstremi As WebControl.WebTextBox
+    Friend WithEvents GBRicerca As WebControl.WebTextBox
+    Friend WithEvents GBSearchUtente As WebControl.WebTextBox
+    Friend WithEvents ButtonNuovaPratica As System.Windows.Forms.Button
+    Friend WithEvents ButtonEliminaPratica As System.Windows.Forms.Button
+    Friend WithEvents GBRigaTrovate As WebControl.WebTextBox
+    Friend WithEvents GB_DettaglioPratica As WebControl.WebTextBox
+    Friend WithEvents lblOggetto As System.Windows.Forms.Label
+    Friend WithEvents cmbTipoRegistro As WebControl.WebCombo
+    Friend WithEvents dtCreazioneDal As WebControl.WebCheckBox
+    Friend WithEvents lblIntervento As System.Windows.Forms.Label
+    Friend WithEvents dtCreazioneAl As WebControl.WebCheckBox
+    Friend WithEvents DtCreazioneAl_Dal As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtCreazioneDt_al As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblAl As System.Windows.Forms.Label
+    Friend WithEvents lblDal As System.Windows.Forms.Label
+    Friend WithEvents txtDataInizioCreazione As WebControl.WebTextBox
+    Friend WithEvents txtNrPratica As WebControl.WebTextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents dtAssegnazioneDal As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents DtAssegnazioneAl As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LvwDati As System.Windows.Forms.ListView
+    Friend WithEvents btnAnnulla As System.Windows.Forms.Button
+    Friend WithEvents btnSalva As System.Windows.Forms.Button
+    Friend WithEvents ChkConNote As WebControl.WebCheckBox
+    Friend WithEvents LvwFascicoli As System.Windows.Forms.ListView
+    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItemSeleziona As WebControl.WebCheckBox
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItemAzzera As WebControl.WebCheckBox
+    Friend WithEvents btnEsporta As System.Windows.Forms.Button
 End Class

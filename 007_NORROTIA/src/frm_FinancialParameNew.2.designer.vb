@@ -559,6 +559,9 @@ Partial Class frm_FinancialParameNew
         Me.btn_close = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_close)
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
+        Me.btn_confirm = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_confirm)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents btn_confirm As System.Windows.Forms.Button
 End Class

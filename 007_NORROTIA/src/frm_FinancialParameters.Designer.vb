@@ -531,6 +531,162 @@ Partial Class frm_FinancialParameters
         Me.Controls.Add(Me.txt_Param03)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
+        Me.txt_WhereConditionCE = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_WhereConditionCE)
+        Me.lbl_Param01 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param01)
+        Me.lbl_Param02 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param02)
+        Me.lbl_Param03 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param03)
+        Me.lbl_Param04 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param04)
+        Me.lbl_Param05 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param05)
+        Me.lbl_Param06 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param06)
+        Me.lbl_Param07 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param07)
+        Me.lbl_Param08 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param08)
+        Me.lbl_Param09 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param09)
+        Me.lbl_Param10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param10)
+        Me.lbl_Param11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param11)
+        Me.lbl_Param12 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param12)
+        Me.lbl_Param13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param13)
+        Me.lbl_Param14 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param14)
+        Me.lbl_Param15 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param15)
+        Me.lbl_Param16 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param16)
+        Me.lbl_Param17 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param17)
+        Me.lbl_Param18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param18)
+        Me.lbl_Param19 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param19)
+        Me.lbl_Param20 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param20)
+        Me.lbl_Param21 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param21)
+        Me.lbl_Param22 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param22)
+        Me.lbl_Param23 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param23)
+        Me.lbl_Param24 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param24)
+        Me.lbl_Param25 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param25)
+        Me.lbl_Param26 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param26)
+        Me.lbl_Param27 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param27)
+        Me.lbl_Param28 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param28)
+        Me.lbl_Param29 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param29)
+        Me.lbl_Param30 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param30)
+        Me.lbl_Param31 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param31)
+        Me.lbl_Param32 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param32)
+        Me.lbl_Param33 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param33)
+        Me.lbl_Param34 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param34)
+        Me.lbl_Param35 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param35)
+        Me.lbl_Param36 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param36)
+        Me.lbl_Param37 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param37)
+        Me.lbl_Param38 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param38)
+        Me.lbl_Param39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param39)
+        Me.lbl_Param40 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param40)
+        Me.lbl_WhereConditionCE = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_WhereConditionCE)
+        Me.lbl_TrasforXBRL = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_TrasforXBRL)
+        Me.lbl_Param43 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param43)
+        Me.lbl_Param44 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param44)
+        Me.lbl_Param45 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param45)
+        Me.txt_Param45 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Param45)
+        Me.lbl_Param46 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param46)
+        Me.txt_Param46 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Param46)
+        Me.lbl_Param47 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param47)
+        Me.txt_Param47 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Param47)
+        Me.lbl_Param48 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param48)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents txt_WhereConditionCE As WebControl.WebTextBox
+    Friend WithEvents lbl_Param01 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param02 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param03 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param04 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param05 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param06 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param07 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param08 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param13 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param17 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param18 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param21 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param22 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param23 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param24 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param25 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param27 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param28 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param29 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param30 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param31 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param32 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param33 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param34 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param35 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param36 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param37 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param38 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param39 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param40 As System.Windows.Forms.Label
+    Friend WithEvents lbl_WhereConditionCE As System.Windows.Forms.Label
+    Friend WithEvents lbl_TrasforXBRL As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param43 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param44 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param45 As System.Windows.Forms.Label
+    Friend WithEvents txt_Param45 As WebControl.WebTextBox
+    Friend WithEvents lbl_Param46 As System.Windows.Forms.Label
+    Friend WithEvents txt_Param46 As WebControl.WebTextBox
+    Friend WithEvents lbl_Param47 As System.Windows.Forms.Label
+    Friend WithEvents txt_Param47 As WebControl.WebTextBox
+    Friend WithEvents lbl_Param48 As System.Windows.Forms.Label
 End Class

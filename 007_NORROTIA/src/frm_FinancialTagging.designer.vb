@@ -839,6 +839,12 @@ Partial Class frm_FinancialTagging
         Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.tv_BS = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.tv_BS)
+        Me.spd_financial_statement = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.spd_financial_statement)
+        Me.ContextMenuStrip5 = New System.Windows.Forms.ContextMenuStrip()
+        Me.cms_treegridview_insert_Delete = New System.Windows.Forms.ContextMenuStrip()
         Me.ResumeLayout(False)
 
     End Sub
@@ -875,4 +881,8 @@ Partial Class frm_FinancialTagging
     Friend WithEvents btnOpenExcel As System.Windows.Forms.Button
     Friend WithEvents tgvw As AdvancedDataGridView.TreeGridView
     Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents tv_BS As AdvancedDataGridView.TreeGridView
+    Friend WithEvents spd_financial_statement As AxOWC11.AxSpreadsheet
+    Friend WithEvents ContextMenuStrip5 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cms_treegridview_insert_Delete As System.Windows.Forms.ContextMenuStrip
 End Class

@@ -1027,6 +1027,106 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.btn_pvs)
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label5)
+        Me.trv_financial = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.trv_financial)
+        Me.xlsApplication = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.xlsApplication)
+        Me.mnt_insertrow = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mnt_insertrow)
+        Me.mnt_insertupdatetuplelabel = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mnt_insertupdatetuplelabel)
+        Me.mnu_removerealtag = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_removetuple = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_runcalculationtree = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMain1 = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.TreeMain1)
+        Me.nrt_file_Selector = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.nrt_file_Selector)
+        Me.fpSpread12 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.fpSpread12)
+        Me.TLBenh2 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.TLBenh2)
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Panel1)
+        Me.SpltC2 = New System.Windows.Forms.SplitContainer()
+        Me.Controls.Add(Me.SpltC2)
+        Me.GrpBox3 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.GrpBox3)
+        Me.Spreadsheet_ThuyetMinh = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.Spreadsheet_ThuyetMinh)
+        Me.ms_tm = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.ms_tm)
+        Me.code = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.code)
+        Me.un_id = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.un_id)
+        Me.treeGridColumn2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.treeGridColumn2)
+        Me.btn_Ok = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Ok)
+        Me.lbl_TG = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_TG)
+        Me.btn_ImportCoa = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_ImportCoa)
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button1)
+        Me.btn_CTR = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_CTR)
+        Me.btn_EditTemplate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_EditTemplate)
+        Me.label14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.label14)
+        Me.lblMasothue = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMasothue)
+        Me.Lbl_kxv = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_kxv)
+        Me.btn_First = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_First)
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button2)
+        Me.Col_ID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_ID)
+        Me.Col_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_Name)
+        Me.Col_TagName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_TagName)
+        Me.Col_TagValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_TagValue)
+        Me.con_Tagthuyetminh = New WebControl.WebCombo()
+        Me.Controls.Add(Me.con_Tagthuyetminh)
+        Me.TagTheoChiTieu_Item = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem)
+        Me.TạoMớiTenToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TạoMớiTenToolStripMenuItem)
+        Me.mnu_Add_mst = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TagTheoToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TagTheoToolStripMenuItem)
+        Me.XóaThẻToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.XóaThẻToolStripMenuItem)
+        Me.XóToolStripMenuItem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.XóToolStripMenuItem)
+        Me.GhiChiTietToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.XóaToolStripMenuItem1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.XóaToolStripMenuItem1)
+        Me.TạoMớiTenToolStripMenuItem1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TạoMớiTenToolStripMenuItem1)
+        Me.optMenuRightTagDinhNghia = New WebControl.WebCombo()
+        Me.Controls.Add(Me.optMenuRightTagDinhNghia)
+        Me.mnu_dinhnghiatag = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_xoaTagDN = New System.Windows.Forms.ToolStripMenuItem()
+        Me.l_nodeFinTag = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.l_nodeFinTag)
+        Me.l_nodeChild = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.l_nodeChild)
+        Me.ESRemainNode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ESRemainNode)
+        Me.F_BeginningPeriod_TreeNode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.F_BeginningPeriod_TreeNode)
+        Me.i = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.i)
+        Me.sectionNode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.sectionNode)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1083,4 +1183,58 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents btnImportFromExcel As System.Windows.Forms.Button
     Friend WithEvents dgr_ThoMo As AdvancedDataGridView.TreeGridView
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents trv_financial As AdvancedDataGridView.TreeGridView
+    Friend WithEvents xlsApplication As AxOWC11.AxSpreadsheet
+    Friend WithEvents mnt_insertrow As WebControl.WebTextBox
+    Friend WithEvents mnt_insertupdatetuplelabel As WebControl.WebTextBox
+    Friend WithEvents mnu_removerealtag As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_removetuple As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_runcalculationtree As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TreeMain1 As AdvancedDataGridView.TreeGridView
+    Friend WithEvents nrt_file_Selector As AdvancedDataGridView.TreeGridView
+    Friend WithEvents fpSpread12 As AxOWC11.AxSpreadsheet
+    Friend WithEvents TLBenh2 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents SpltC2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents GrpBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Spreadsheet_ThuyetMinh As AxOWC11.AxSpreadsheet
+    Friend WithEvents ms_tm As GenericDataGridView.GenericDataGridView
+    Friend WithEvents code As GenericDataGridView.GenericDataGridView
+    Friend WithEvents un_id As WebControl.WebTextBox
+    Friend WithEvents treeGridColumn2 As WebControl.WebTextBox
+    Friend WithEvents btn_Ok As System.Windows.Forms.Button
+    Friend WithEvents lbl_TG As System.Windows.Forms.Label
+    Friend WithEvents btn_ImportCoa As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btn_CTR As System.Windows.Forms.Button
+    Friend WithEvents btn_EditTemplate As System.Windows.Forms.Button
+    Friend WithEvents label14 As WebControl.WebTextBox
+    Friend WithEvents lblMasothue As System.Windows.Forms.Label
+    Friend WithEvents Lbl_kxv As System.Windows.Forms.Label
+    Friend WithEvents btn_First As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Col_ID As WebControl.WebTextBox
+    Friend WithEvents Col_Name As WebControl.WebTextBox
+    Friend WithEvents Col_TagName As WebControl.WebTextBox
+    Friend WithEvents Col_TagValue As WebControl.WebTextBox
+    Friend WithEvents con_Tagthuyetminh As WebControl.WebCombo
+    Friend WithEvents TagTheoChiTieu_Item As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tỷGiáGhiChúTiêuChuẩnToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents TạoMớiTenToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents mnu_Add_mst As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TagTheoToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents XóaThẻToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents XóToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents GhiChiTietToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XóaToolStripMenuItem1 As WebControl.WebTextBox
+    Friend WithEvents TạoMớiTenToolStripMenuItem1 As WebControl.WebTextBox
+    Friend WithEvents optMenuRightTagDinhNghia As WebControl.WebCombo
+    Friend WithEvents mnu_dinhnghiatag As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnu_xoaTagDN As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents l_nodeFinTag As WebControl.WebTextBox
+    Friend WithEvents l_nodeChild As WebControl.WebTextBox
+    Friend WithEvents ESRemainNode As WebControl.WebTextBox
+    Friend WithEvents F_BeginningPeriod_TreeNode As WebControl.WebTextBox
+    Friend WithEvents i As WebControl.WebCheckBox
+    Friend WithEvents sectionNode As WebControl.WebTextBox
 End Class

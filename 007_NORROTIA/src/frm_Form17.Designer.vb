@@ -601,6 +601,84 @@ Partial Class frm_Form17
         Me.Controls.Add(Me.btnfinadvisCin)
         Me.btnSubmit_prereq = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnSubmit_prereq)
+        Me.tab_main = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tab_main)
+        Me.cbodeSubmissionD0 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.cbodeSubmissionD0)
+        Me.ckconfirm = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.ckconfirm)
+        Me.radPOALegalPerson = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radPOALegalPerson)
+        Me.radPOAIndividuals = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radPOAIndividuals)
+        Me.rdoPOBIndividuals = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoPOBIndividuals)
+        Me.rdoPOBLegalPerson = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoPOBLegalPerson)
+        Me.rdoAutho1Individuals = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAutho1Individuals)
+        Me.rdoAutho1LegalPerson = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAutho1LegalPerson)
+        Me.cboPOBIndustry3 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboPOBIndustry3)
+        Me.cboPositionCapacityBmit = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboPositionCapacityBmit)
+        Me.cboDepartmentcode1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboDepartmentcode1)
+        Me.txtPOAIndustry1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPOAIndustry1)
+        Me.txtPOBIndividuals = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPOBIndividuals)
+        Me.txtAutho1IndustryA3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAutho1IndustryA3)
+        Me.txtPartyType1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPartyType1)
+        Me.txtOtherName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherName1)
+        Me.txtDeclarationName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDeclarationName1)
+        Me.txtAppointPositionCapacity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAppointPositionCapacity)
+        Me.txtAuthorizedRepresentati1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAuthorizedRepresentati1)
+        Me.txtAppointPositionCapacity1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAppointPositionCapacity1)
+        Me.txtTaxOfficerPartyName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTaxOfficerPartyName1)
+        Me.txtTin1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTin1)
+        Me.txtAutho1IndividualsR3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAutho1IndividualsR3)
+        Me.txtAutho1OtherNames3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAutho1OtherNames3)
+        Me.txtLegalPerson = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLegalPerson)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents tab_main As System.Windows.Forms.TabControl
+    Friend WithEvents cbodeSubmissionD0 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ckconfirm As System.Windows.Forms.DateTimePicker
+    Friend WithEvents radPOALegalPerson As WebControl.WebCheckBox
+    Friend WithEvents radPOAIndividuals As WebControl.WebCheckBox
+    Friend WithEvents rdoPOBIndividuals As WebControl.WebRadioButton
+    Friend WithEvents rdoPOBLegalPerson As WebControl.WebRadioButton
+    Friend WithEvents rdoAutho1Individuals As WebControl.WebRadioButton
+    Friend WithEvents rdoAutho1LegalPerson As WebControl.WebRadioButton
+    Friend WithEvents cboPOBIndustry3 As WebControl.WebCombo
+    Friend WithEvents cboPositionCapacityBmit As WebControl.WebCombo
+    Friend WithEvents cboDepartmentcode1 As WebControl.WebCombo
+    Friend WithEvents txtPOAIndustry1 As WebControl.WebTextBox
+    Friend WithEvents txtPOBIndividuals As WebControl.WebTextBox
+    Friend WithEvents txtAutho1IndustryA3 As WebControl.WebTextBox
+    Friend WithEvents txtPartyType1 As WebControl.WebTextBox
+    Friend WithEvents txtOtherName1 As WebControl.WebTextBox
+    Friend WithEvents txtDeclarationName1 As WebControl.WebTextBox
+    Friend WithEvents txtAppointPositionCapacity As WebControl.WebTextBox
+    Friend WithEvents txtAuthorizedRepresentati1 As WebControl.WebTextBox
+    Friend WithEvents txtAppointPositionCapacity1 As WebControl.WebTextBox
+    Friend WithEvents txtTaxOfficerPartyName1 As WebControl.WebTextBox
+    Friend WithEvents txtTin1 As WebControl.WebTextBox
+    Friend WithEvents txtAutho1IndividualsR3 As WebControl.WebTextBox
+    Friend WithEvents txtAutho1OtherNames3 As WebControl.WebTextBox
+    Friend WithEvents txtLegalPerson As WebControl.WebTextBox
 End Class

@@ -603,6 +603,9 @@ Partial Class frm_Form18
         Me.Controls.Add(Me.btn_Generate)
         Me.btn_help = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_help)
+        Me.tlcal00101 = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tlcal00101)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents tlcal00101 As System.Windows.Forms.TabControl
 End Class

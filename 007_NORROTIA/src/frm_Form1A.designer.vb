@@ -1058,7 +1058,124 @@ Partial Class frm_Form1A
         Me.Controls.Add(Me.txtsrn)
         Me.tx_Response = New WebControl.WebTextBox()
         Me.Controls.Add(Me.tx_Response)
+        Me.TextBox45 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox45)
+        Me.TextBox89 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox89)
+        Me.TextBox81 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox81)
+        Me.TextBox73 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox73)
+        Me.TextBox65 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox65)
+        Me.ComboBox5 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox5)
+        Me.TextBox85 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox85)
+        Me.TextBox77 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox77)
+        Me.TextBox69 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox69)
+        Me.TextBox61 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox61)
+        Me.TextBox53 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox53)
+        Me.cmbmeasure = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbmeasure)
+        Me.cmbheader = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbheader)
+        Me.TextBox33 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox33)
+        Me.TextBox41 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox41)
+        Me.TextBox37 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox37)
+        Me.TextBox93 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox93)
+        Me.ComboBox10 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox10)
+        Me.ComboBox3 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox3)
+        Me.TextBox4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox4)
+        Me.txtlineno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtlineno)
+        Me.Form1ATabControl = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.Form1ATabControl)
+        Me.Code_of_EthicsRadioButton = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Code_of_EthicsRadioButton)
+        Me.Other_Fund_CheckBox = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Other_Fund_CheckBox)
+        Me.Affiliated_with_FinancialCompanyYesRadioButton = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Affiliated_with_FinancialCompanyYesRadioButton)
+        Me.Adviser_or_Sub_Adviser_CheckBox = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Adviser_or_Sub_Adviser_CheckBox)
+        Me.Affiliated_with_FinancialCompanyNoRadioButton = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Affiliated_with_FinancialCompanyNoRadioButton)
+        Me.Code_of_Ethics_Violation_YesRadioButton = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Code_of_Ethics_Violation_YesRadioButton)
+        Me.NoneRadioButton = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.NoneRadioButton)
+        Me.rb_desagrupadosd = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_desagrupadosd)
+        Me.rb_seguroalpla = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_seguroalpla)
+        Me.cb_tipo_ent = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cb_tipo_ent)
+        Me.cb_objsocial = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cb_objsocial)
+        Me.rb_noobligadodc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_noobligadodc)
+        Me.rb_Cuentasplazo = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Cuentasplazo)
+        Me.rb_persona_nat = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_persona_nat)
+        Me.rb_informativode = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_informativode)
+        Me.rb_desagrupadoxc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_desagrupadoxc)
+        Me.tabTabProfiles = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabTabProfiles)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tx_Response As WebControl.WebTextBox
+    Friend WithEvents TextBox45 As WebControl.WebTextBox
+    Friend WithEvents TextBox89 As WebControl.WebTextBox
+    Friend WithEvents TextBox81 As WebControl.WebTextBox
+    Friend WithEvents TextBox73 As WebControl.WebTextBox
+    Friend WithEvents TextBox65 As WebControl.WebTextBox
+    Friend WithEvents ComboBox5 As WebControl.WebCombo
+    Friend WithEvents TextBox85 As WebControl.WebTextBox
+    Friend WithEvents TextBox77 As WebControl.WebTextBox
+    Friend WithEvents TextBox69 As WebControl.WebTextBox
+    Friend WithEvents TextBox61 As WebControl.WebTextBox
+    Friend WithEvents TextBox53 As WebControl.WebTextBox
+    Friend WithEvents cmbmeasure As WebControl.WebTextBox
+    Friend WithEvents cmbheader As WebControl.WebTextBox
+    Friend WithEvents TextBox33 As WebControl.WebTextBox
+    Friend WithEvents TextBox41 As WebControl.WebTextBox
+    Friend WithEvents TextBox37 As WebControl.WebTextBox
+    Friend WithEvents TextBox93 As WebControl.WebTextBox
+    Friend WithEvents ComboBox10 As WebControl.WebCombo
+    Friend WithEvents ComboBox3 As WebControl.WebCombo
+    Friend WithEvents TextBox4 As WebControl.WebTextBox
+    Friend WithEvents txtlineno As WebControl.WebTextBox
+    Friend WithEvents Form1ATabControl As System.Windows.Forms.TabControl
+    Friend WithEvents Code_of_EthicsRadioButton As WebControl.WebCheckBox
+    Friend WithEvents Other_Fund_CheckBox As WebControl.WebCheckBox
+    Friend WithEvents Affiliated_with_FinancialCompanyYesRadioButton As WebControl.WebCheckBox
+    Friend WithEvents Adviser_or_Sub_Adviser_CheckBox As WebControl.WebCheckBox
+    Friend WithEvents Affiliated_with_FinancialCompanyNoRadioButton As WebControl.WebCheckBox
+    Friend WithEvents Code_of_Ethics_Violation_YesRadioButton As WebControl.WebCheckBox
+    Friend WithEvents NoneRadioButton As WebControl.WebCheckBox
+    Friend WithEvents rb_desagrupadosd As WebControl.WebRadioButton
+    Friend WithEvents rb_seguroalpla As WebControl.WebRadioButton
+    Friend WithEvents cb_tipo_ent As WebControl.WebTextBox
+    Friend WithEvents cb_objsocial As WebControl.WebTextBox
+    Friend WithEvents rb_noobligadodc As WebControl.WebRadioButton
+    Friend WithEvents rb_Cuentasplazo As WebControl.WebRadioButton
+    Friend WithEvents rb_persona_nat As WebControl.WebRadioButton
+    Friend WithEvents rb_informativode As WebControl.WebRadioButton
+    Friend WithEvents rb_desagrupadoxc As WebControl.WebRadioButton
+    Friend WithEvents tabTabProfiles As System.Windows.Forms.TabControl
 End Class

@@ -1093,6 +1093,303 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.txtCompanyID)
         Me.txtTaxYearS = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtTaxYearS)
+        Me.txt_Pa_Co_Sa_Spec_28 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Co_Sa_Spec_28)
+        Me.txt_Amt_Pa_Pa_Non_Equi_Cur_29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Amt_Pa_Pa_Non_Equi_Cur_29)
+        Me.txt_Pa_Offer_Pr_App_Spe_Cur_30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Offer_Pr_App_Spe_Cur_30)
+        Me.txt_Pa_Pre_Pr_App_31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Pre_Pr_App_31)
+        Me.txt_Pa_Offer_Pr_Offer_32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Offer_Pr_Offer_32)
+        Me.txt_Pa_Pre_Pr_Offer_33 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Pre_Pr_Offer_33)
+        Me.TABCON = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.TABCON)
+        Me.txt_Pr_Offer_Pai_Sh_Can_Offer = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pai_Sh_Can_Offer)
+        Me.txt_Pr_Offer_Pai_Sh_Can_Offer_Ind = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pai_Sh_Can_Offer_Ind)
+        Me.txt_Pr_Offer_Pai_Sh_Can_Offer_Ot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pai_Sh_Can_Offer_Ot)
+        Me.txt_Pr_Offer_Pr_Is = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pr_Is)
+        Me.txt_Pr_Offer_Pr_Is_Pu_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pr_Is_Pu_Iss)
+        Me.txt_Pr_Offer_Pr_Is_Rights_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pr_Offer_Pr_Is_Rights_Iss)
+        Me.txt_W_Pr_Offer_Pr_Is = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pr_Is)
+        Me.txt_W_Pr_Offer_Pr_Is_Pu_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pr_Is_Pu_Iss)
+        Me.txt_W_Pr_Offer_Pr_Is_Rights_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pr_Is_Rights_Iss)
+        Me.txt_W_QIP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_QIP)
+        Me.txt_W_QIP_Equity_Share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_QIP_Equity_Share)
+        Me.txt_W_QIP_CCPS = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_QIP_CCPS)
+        Me.txt_C_QIP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_QIP)
+        Me.txt_C_QIP_SEBI = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_QIP_SEBI)
+        Me.txt_C_QIP_ESCCPPS = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_QIP_ESCCPPS)
+        Me.txt_C_Pr_Offer_Pr_Is = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pr_Is)
+        Me.txt_C_Pr_Offer_Pr_Is_Pu_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pr_Is_Pu_Iss)
+        Me.txt_C_Pr_Offer_Pr_Is_Rights_Iss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pr_Is_Rights_Iss)
+        Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer)
+        Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ind = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ind)
+        Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ot)
+        Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer)
+        Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ind = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ind)
+        Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ot)
+        Me.txt_Pa_Co_Sa_27 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pa_Co_Sa_27)
+        Me.cmb_Data66 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Data66)
+        Me.cmb_Desig_Pe_Aut_Sp_Mee = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Desig_Pe_Aut_Sp_Mee)
+        Me.cmb_Cat_sub = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Cat_sub)
+        Me.DTP1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP1)
+        Me.DTP3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP3)
+        Me.DTP5 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP5)
+        Me.txt_ValueB1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueB1)
+        Me.TabCtrl = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.TabCtrl)
+        Me.txt_DetailB1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailB1)
+        Me.txt_SubValueB1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueB1)
+        Me.txt_Code1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Code1)
+        Me.txt_CodeDetail1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CodeDetail1)
+        Me.txt_Required1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required1)
+        Me.txt_ValueA2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueA2)
+        Me.txt_DetailA2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailA2)
+        Me.txt_SubValueA2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueA2)
+        Me.chk_MFSONLN = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_MFSONLN)
+        Me.txt_ValueB2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueB2)
+        Me.txt_DetailB2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailB2)
+        Me.txt_SubValueB2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueB2)
+        Me.txt_Required2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required2)
+        Me.txt_ValueA3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueA3)
+        Me.text7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.text7)
+        Me.txt_DetailA3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailA3)
+        Me.txt_SubValueA3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueA3)
+        Me.txt_ValueB3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueB3)
+        Me.txt_DetailB3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailB3)
+        Me.txt_SubValueB3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueB3)
+        Me.txt_Required3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required3)
+        Me.txt_ValueA4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueA4)
+        Me.txt_DetailA4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailA4)
+        Me.txt_SubValueA4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueA4)
+        Me.text3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.text3)
+        Me.txt_ValueB4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueB4)
+        Me.txt_DetailB4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailB4)
+        Me.txt_SubValueB4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueB4)
+        Me.txt_TotalValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_TotalValue)
+        Me.txt_Required4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required4)
+        Me.txt_Required5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required5)
+        Me.txt_Required6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required6)
+        Me.txt_Required7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required7)
+        Me.txt_Required8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required8)
+        Me.txt_Required9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required9)
+        Me.txt_Required10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Required10)
+        Me.txt_mas211 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_mas211)
+        Me.txt_ValueA1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ValueA1)
+        Me.txt_SubValueA1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SubValueA1)
+        Me.lvw_Items1 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_Items1)
+        Me.lvw_Items2 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_Items2)
+        Me.rdo_Type1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_Type1)
+        Me.rdo_Type2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_Type2)
+        Me.txt_DecisionNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DecisionNo)
+        Me.chk_Confirm = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Confirm)
+        Me.chk_0073 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0073)
+        Me.cbo_Manager = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_Manager)
+        Me.cbo_IssuingAuthority = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_IssuingAuthority)
+        Me.cbo_TechnicalOffice = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_TechnicalOffice)
+        Me.txt_mas011 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_mas011)
+        Me.chk_0077 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0077)
+        Me.chk_0094 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0094)
+        Me.chk_0095 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0095)
+        Me.chk_0096 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0096)
+        Me.chk_0091 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0091)
+        Me.chk_0097 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0097)
+        Me.chk_0092 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0092)
+        Me.chk_0093 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_0093)
+        Me.txt_DetailA1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DetailA1)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents txt_Pa_Co_Sa_Spec_28 As WebControl.WebTextBox
+    Friend WithEvents txt_Amt_Pa_Pa_Non_Equi_Cur_29 As WebControl.WebTextBox
+    Friend WithEvents txt_Pa_Offer_Pr_App_Spe_Cur_30 As WebControl.WebTextBox
+    Friend WithEvents txt_Pa_Pre_Pr_App_31 As WebControl.WebTextBox
+    Friend WithEvents txt_Pa_Offer_Pr_Offer_32 As WebControl.WebTextBox
+    Friend WithEvents txt_Pa_Pre_Pr_Offer_33 As WebControl.WebTextBox
+    Friend WithEvents TABCON As System.Windows.Forms.TabControl
+    Friend WithEvents txt_Pr_Offer_Pai_Sh_Can_Offer As WebControl.WebTextBox
+    Friend WithEvents txt_Pr_Offer_Pai_Sh_Can_Offer_Ind As WebControl.WebTextBox
+    Friend WithEvents txt_Pr_Offer_Pai_Sh_Can_Offer_Ot As WebControl.WebTextBox
+    Friend WithEvents txt_Pr_Offer_Pr_Is As WebControl.WebTextBox
+    Friend WithEvents txt_Pr_Offer_Pr_Is_Pu_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_Pr_Offer_Pr_Is_Rights_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pr_Is As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pr_Is_Pu_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pr_Is_Rights_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_W_QIP As WebControl.WebTextBox
+    Friend WithEvents txt_W_QIP_Equity_Share As WebControl.WebTextBox
+    Friend WithEvents txt_W_QIP_CCPS As WebControl.WebTextBox
+    Friend WithEvents txt_C_QIP As WebControl.WebTextBox
+    Friend WithEvents txt_C_QIP_SEBI As WebControl.WebTextBox
+    Friend WithEvents txt_C_QIP_ESCCPPS As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pr_Is As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pr_Is_Pu_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pr_Is_Rights_Iss As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pai_Sh_Can_Offer As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ind As WebControl.WebTextBox
+    Friend WithEvents txt_W_Pr_Offer_Pai_Sh_Can_Offer_Ot As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pai_Sh_Can_Offer As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ind As WebControl.WebTextBox
+    Friend WithEvents txt_C_Pr_Offer_Pai_Sh_Can_Offer_Ot As WebControl.WebTextBox
+    Friend WithEvents txt_Pa_Co_Sa_27 As WebControl.WebTextBox
+    Friend WithEvents cmb_Data66 As WebControl.WebCombo
+    Friend WithEvents cmb_Desig_Pe_Aut_Sp_Mee As WebControl.WebCombo
+    Friend WithEvents cmb_Cat_sub As WebControl.WebCombo
+    Friend WithEvents DTP1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DTP3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DTP5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_ValueB1 As WebControl.WebTextBox
+    Friend WithEvents TabCtrl As System.Windows.Forms.TabControl
+    Friend WithEvents txt_DetailB1 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueB1 As WebControl.WebTextBox
+    Friend WithEvents txt_Code1 As WebControl.WebTextBox
+    Friend WithEvents txt_CodeDetail1 As WebControl.WebTextBox
+    Friend WithEvents txt_Required1 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueA2 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailA2 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueA2 As WebControl.WebTextBox
+    Friend WithEvents chk_MFSONLN As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_ValueB2 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailB2 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueB2 As WebControl.WebTextBox
+    Friend WithEvents txt_Required2 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueA3 As WebControl.WebTextBox
+    Friend WithEvents text7 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailA3 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueA3 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueB3 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailB3 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueB3 As WebControl.WebTextBox
+    Friend WithEvents txt_Required3 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueA4 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailA4 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueA4 As WebControl.WebTextBox
+    Friend WithEvents text3 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueB4 As WebControl.WebTextBox
+    Friend WithEvents txt_DetailB4 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueB4 As WebControl.WebTextBox
+    Friend WithEvents txt_TotalValue As WebControl.WebTextBox
+    Friend WithEvents txt_Required4 As WebControl.WebTextBox
+    Friend WithEvents txt_Required5 As WebControl.WebTextBox
+    Friend WithEvents txt_Required6 As WebControl.WebTextBox
+    Friend WithEvents txt_Required7 As WebControl.WebTextBox
+    Friend WithEvents txt_Required8 As WebControl.WebTextBox
+    Friend WithEvents txt_Required9 As WebControl.WebTextBox
+    Friend WithEvents txt_Required10 As WebControl.WebTextBox
+    Friend WithEvents txt_mas211 As WebControl.WebTextBox
+    Friend WithEvents txt_ValueA1 As WebControl.WebTextBox
+    Friend WithEvents txt_SubValueA1 As WebControl.WebTextBox
+    Friend WithEvents lvw_Items1 As System.Windows.Forms.ListView
+    Friend WithEvents lvw_Items2 As System.Windows.Forms.ListView
+    Friend WithEvents rdo_Type1 As WebControl.WebRadioButton
+    Friend WithEvents rdo_Type2 As WebControl.WebRadioButton
+    Friend WithEvents txt_DecisionNo As WebControl.WebTextBox
+    Friend WithEvents chk_Confirm As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0073 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbo_Manager As WebControl.WebCombo
+    Friend WithEvents cbo_IssuingAuthority As WebControl.WebCombo
+    Friend WithEvents cbo_TechnicalOffice As WebControl.WebCombo
+    Friend WithEvents txt_mas011 As WebControl.WebTextBox
+    Friend WithEvents chk_0077 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0094 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0095 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0096 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0091 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0097 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0092 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_0093 As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_DetailA1 As WebControl.WebTextBox
 End Class

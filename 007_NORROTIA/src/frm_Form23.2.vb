@@ -1932,6 +1932,56 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.lbl_designation)
         Me.btn_UplTemp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_UplTemp)
+        Me.lv_InProgress = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lv_InProgress)
+        Me.chk_AgreementPassed = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_AgreementPassed)
+        Me.chk_DeADiAgm = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_DeADiAgm)
+        Me.txt_AgreementDesc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_AgreementDesc)
+        Me.txt_AmtOfSec = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_AmtOfSec)
+        Me.dtp_DateOfAgreement = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateOfAgreement)
+        Me.cbo_ClaOfSec = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_ClaOfSec)
+        Me.Chk_Variation = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Chk_Variation)
+        Me.chk_mergeresolutions = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_mergeresolutions)
+        Me.TextBox_SQ1_ReasonForVariation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox_SQ1_ReasonForVariation)
+        Me.TextBox_SQ1_ReasonWithdraw = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox_SQ1_ReasonWithdraw)
+        Me.ListView_PartiesInSummary = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ListView_PartiesInSummary)
+        Me.dtp_ProMeeting = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_ProMeeting)
+        Me.dtp_DateOfEGM = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateOfEGM)
+        Me.dtp_DateOfLetterOfNotice = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateOfLetterOfNotice)
+        Me.dtp_DateOfDMS = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateOfDMS)
+        Me.RadioButton_ExtraordinaryResolution = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton_ExtraordinaryResolution)
+        Me.cbo_AdvertisedAgreement = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_AdvertisedAgreement)
+        Me.TextBox_SQ4_ReasonNotAdvertise = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox_SQ4_ReasonNotAdvertise)
+        Me.RadioButton_SQ7_OmitPassAgreement_Yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton_SQ7_OmitPassAgreement_Yes)
+        Me.dtp_SQ7_OmitPassAgreement = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_SQ7_OmitPassAgreement)
+        Me.RadioButton_SQ1_ChangeOfLiquidator_No = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton_SQ1_ChangeOfLiquidator_No)
+        Me.Panel_ProMeeting = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Panel_ProMeeting)
+        Me.RadioButton_SQ7_OmitPassAgreement_No = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton_SQ7_OmitPassAgreement_No)
+        Me.Panel_SQ7_OmitPassAgreement = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Panel_SQ7_OmitPassAgreement)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2169,4 +2219,29 @@ Partial Public Class frm_Form23
     Friend WithEvents chk_TotalComIncOthChanges As WebControl.WebCheckBox
     Friend WithEvents cmb_TotalComIncOthChangesRemark As WebControl.WebCombo
     Friend WithEvents btn_Next As System.Windows.Forms.Button
+    Friend WithEvents lv_InProgress As System.Windows.Forms.ListView
+    Friend WithEvents chk_AgreementPassed As WebControl.WebCheckBox
+    Friend WithEvents chk_DeADiAgm As WebControl.WebCheckBox
+    Friend WithEvents txt_AgreementDesc As WebControl.WebTextBox
+    Friend WithEvents txt_AmtOfSec As WebControl.WebTextBox
+    Friend WithEvents dtp_DateOfAgreement As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cbo_ClaOfSec As WebControl.WebCombo
+    Friend WithEvents Chk_Variation As WebControl.WebCheckBox
+    Friend WithEvents chk_mergeresolutions As WebControl.WebCheckBox
+    Friend WithEvents TextBox_SQ1_ReasonForVariation As WebControl.WebTextBox
+    Friend WithEvents TextBox_SQ1_ReasonWithdraw As WebControl.WebTextBox
+    Friend WithEvents ListView_PartiesInSummary As WebControl.WebCombo
+    Friend WithEvents dtp_ProMeeting As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_DateOfEGM As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_DateOfLetterOfNotice As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_DateOfDMS As System.Windows.Forms.DateTimePicker
+    Friend WithEvents RadioButton_ExtraordinaryResolution As WebControl.WebCheckBox
+    Friend WithEvents cbo_AdvertisedAgreement As WebControl.WebCombo
+    Friend WithEvents TextBox_SQ4_ReasonNotAdvertise As WebControl.WebTextBox
+    Friend WithEvents RadioButton_SQ7_OmitPassAgreement_Yes As WebControl.WebCheckBox
+    Friend WithEvents dtp_SQ7_OmitPassAgreement As System.Windows.Forms.DateTimePicker
+    Friend WithEvents RadioButton_SQ1_ChangeOfLiquidator_No As WebControl.WebCheckBox
+    Friend WithEvents Panel_ProMeeting As WebControl.WebTextBox
+    Friend WithEvents RadioButton_SQ7_OmitPassAgreement_No As WebControl.WebCheckBox
+    Friend WithEvents Panel_SQ7_OmitPassAgreement As WebControl.WebTextBox
 End Class

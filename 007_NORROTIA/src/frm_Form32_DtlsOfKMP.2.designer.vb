@@ -2308,7 +2308,283 @@ Partial Class frm_Form32_DtlsOfKMP
         Me.Controls.Add(Me.dtp_KMP_Cess_To)
         Me.lbl_KMP_Cess_To = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_KMP_Cess_To)
+        Me.txtAddLocality_II = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddLocality_II)
+        Me.txtDINKMP_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDINKMP_I)
+        Me.grbMain = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbMain)
+        Me.grbAddressOfCorresponence = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbAddressOfCorresponence)
+        Me.rdoPrincipalPlaceAddress = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoPrincipalPlaceAddress)
+        Me.cmbIndiaState_II = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbIndiaState_II)
+        Me.rdoAddressODirClaimer = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAddressODirClaimer)
+        Me.rdoAddressOtherThan = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAddressOtherThan)
+        Me.Label76 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label76)
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label39)
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label64)
+        Me.cmbCountry_II = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCountry_II)
+        Me.dteDateofAppointment = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dteDateofAppointment)
+        Me.Label98 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label98)
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label40)
+        Me.cmbDetailsOfCessation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDetailsOfCessation)
+        Me.txtPIN_II = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPIN_II)
+        Me.Label54 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label54)
+        Me.Label52 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label52)
+        Me.dteDateofCessation = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dteDateofCessation)
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label24)
+        Me.Label97 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label97)
+        Me.txtAddressTown_II = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddressTown_II)
+        Me.Label101 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label101)
+        Me.grbTypeOfApp = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbTypeOfApp)
+        Me.rdoMyNewKMP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoMyNewKMP)
+        Me.rdoCeasureAsKMP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoCeasureAsKMP)
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label41)
+        Me.rdoAnualGeneralMeeting_I = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAnualGeneralMeeting_I)
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label42)
+        Me.rdoBoardOfDirectors_I = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoBoardOfDirectors_I)
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label43)
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label44)
+        Me.Label45 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label45)
+        Me.Label124 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label124)
+        Me.dteDateOfROCReceived_III = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dteDateOfROCReceived_III)
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label73)
+        Me.Label122 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label122)
+        Me.Label121 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label121)
+        Me.grbType = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbType)
+        Me.grbResidentAddressKMP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbResidentAddressKMP)
+        Me.rdoNoAddressCompany = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoNoAddressCompany)
+        Me.grbResidentAddressCompany = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbResidentAddressCompany)
+        Me.rdoIndianAddressCompany = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoIndianAddressCompany)
+        Me.grbConstitution = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.grbConstitution)
+        Me.cmbIdentificationTypeKMP_I = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbIdentificationTypeKMP_I)
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label11)
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label22)
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label13)
+        Me.Label53 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label53)
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTitle)
+        Me.rdoYes_I = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoYes_I)
+        Me.rdoNo_I = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoNo_I)
+        Me.lblSheetNo = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblSheetNo)
+        Me.txtAddressLine2_II = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddressLine2_II)
+        Me.txtAddressCity_II = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddressCity_II)
+        Me.Label126 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label126)
+        Me.Label120 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label120)
+        Me.Label84 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label84)
+        Me.Label85 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label85)
+        Me.txtPIN_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPIN_I)
+        Me.cmbCountry_I = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCountry_I)
+        Me.cmbIndiaState_I = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbIndiaState_I)
+        Me.Label91 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label91)
+        Me.txtAddLocality_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddLocality_I)
+        Me.Label92 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label92)
+        Me.txtAddressLine2_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddressLine2_I)
+        Me.Label93 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label93)
+        Me.txtAddressCity_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddressCity_I)
+        Me.Label96 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label96)
+        Me.Label57 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label57)
+        Me.txtSurNameKMP_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSurNameKMP_I)
+        Me.txtMiddleNameKMPI = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMiddleNameKMPI)
+        Me.txtFNameKMPI = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFNameKMPI)
+        Me.txtTitleKMP_I = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTitleKMP_I)
+        Me.dteDateofBirth = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dteDateofBirth)
+        Me.lblGstin = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblGstin)
+        Me.Label58 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label58)
+        Me.lblTitle4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTitle4)
+        Me.lblLine3end = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLine3end)
+        Me.lblTitle5 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTitle5)
+        Me.lblLine2end = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLine2end)
+        Me.lblTitle2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTitle2)
+        Me.lblLine1end = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblLine1end)
+        Me.lblTitle1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblTitle1)
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label8)
+        Me.lblAtleast = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblAtleast)
+        Me.lblModuleName = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblModuleName)
+        Me.rdoCompany = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoCompany)
+        Me.rdoIndividual = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoIndividual)
+        Me.rdoIndianAddressKMP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoIndianAddressKMP)
+        Me.rdoNoAddressKMP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoNoAddressKMP)
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents txtAddLocality_II As WebControl.WebTextBox
+    Friend WithEvents txtDINKMP_I As WebControl.WebTextBox
+    Friend WithEvents grbMain As WebControl.WebTextBox
+    Friend WithEvents grbAddressOfCorresponence As WebControl.WebTextBox
+    Friend WithEvents rdoPrincipalPlaceAddress As WebControl.WebRadioButton
+    Friend WithEvents cmbIndiaState_II As WebControl.WebCombo
+    Friend WithEvents rdoAddressODirClaimer As WebControl.WebRadioButton
+    Friend WithEvents rdoAddressOtherThan As WebControl.WebRadioButton
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents cmbCountry_II As WebControl.WebCombo
+    Friend WithEvents dteDateofAppointment As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents cmbDetailsOfCessation As WebControl.WebCombo
+    Friend WithEvents txtPIN_II As WebControl.WebTextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents dteDateofCessation As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents txtAddressTown_II As WebControl.WebTextBox
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents grbTypeOfApp As WebControl.WebTextBox
+    Friend WithEvents rdoMyNewKMP As WebControl.WebRadioButton
+    Friend WithEvents rdoCeasureAsKMP As WebControl.WebRadioButton
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents rdoAnualGeneralMeeting_I As WebControl.WebRadioButton
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents rdoBoardOfDirectors_I As WebControl.WebRadioButton
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents dteDateOfROCReceived_III As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents grbType As WebControl.WebTextBox
+    Friend WithEvents grbResidentAddressKMP As WebControl.WebTextBox
+    Friend WithEvents rdoNoAddressCompany As WebControl.WebRadioButton
+    Friend WithEvents grbResidentAddressCompany As WebControl.WebTextBox
+    Friend WithEvents rdoIndianAddressCompany As WebControl.WebRadioButton
+    Friend WithEvents grbConstitution As WebControl.WebTextBox
+    Friend WithEvents cmbIdentificationTypeKMP_I As WebControl.WebCombo
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents rdoYes_I As WebControl.WebRadioButton
+    Friend WithEvents rdoNo_I As WebControl.WebRadioButton
+    Friend WithEvents lblSheetNo As System.Windows.Forms.Label
+    Friend WithEvents txtAddressLine2_II As WebControl.WebTextBox
+    Friend WithEvents txtAddressCity_II As WebControl.WebTextBox
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents txtPIN_I As WebControl.WebTextBox
+    Friend WithEvents cmbCountry_I As WebControl.WebCombo
+    Friend WithEvents cmbIndiaState_I As WebControl.WebCombo
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents txtAddLocality_I As WebControl.WebTextBox
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents txtAddressLine2_I As WebControl.WebTextBox
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents txtAddressCity_I As WebControl.WebTextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents txtSurNameKMP_I As WebControl.WebTextBox
+    Friend WithEvents txtMiddleNameKMPI As WebControl.WebTextBox
+    Friend WithEvents txtFNameKMPI As WebControl.WebTextBox
+    Friend WithEvents txtTitleKMP_I As WebControl.WebTextBox
+    Friend WithEvents dteDateofBirth As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblGstin As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle4 As System.Windows.Forms.Label
+    Friend WithEvents lblLine3end As System.Windows.Forms.Label
+    Friend WithEvents lblTitle5 As System.Windows.Forms.Label
+    Friend WithEvents lblLine2end As System.Windows.Forms.Label
+    Friend WithEvents lblTitle2 As System.Windows.Forms.Label
+    Friend WithEvents lblLine1end As System.Windows.Forms.Label
+    Friend WithEvents lblTitle1 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblAtleast As System.Windows.Forms.Label
+    Friend WithEvents lblModuleName As System.Windows.Forms.Label
+    Friend WithEvents rdoCompany As WebControl.WebRadioButton
+    Friend WithEvents rdoIndividual As WebControl.WebRadioButton
+    Friend WithEvents rdoIndianAddressKMP As WebControl.WebRadioButton
+    Friend WithEvents rdoNoAddressKMP As WebControl.WebRadioButton
 End Class

@@ -1732,6 +1732,21 @@ Partial Class frm_Form5
         Me.Controls.Add(Me.__n9385514d971afeefb74d9e1a)
         Me.__n4c989e7b0bdd8d9c81d6e18d = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__n4c989e7b0bdd8d9c81d6e18d)
+        Me.dtpDate1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate1)
+        Me.dtpDate2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate2)
+        Me.dtpDate3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate3)
+        Me.dtpDate4 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate4)
+        Me.dtpDate5 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate5)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents dtpDate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate5 As System.Windows.Forms.DateTimePicker
 End Class

@@ -1731,6 +1731,28 @@ Partial Class frm_FormGNL2
         Me.bkw_loaddata = New System.ComponentModel.BackgroundWorker()
         Me.btn_UplTemp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_UplTemp)
+        Me.tbxCodfisc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxCodfisc)
+        Me.tbxNumRi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxNumRi)
+        Me.dtpDData_inputDt1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDData_inputDt1)
+        Me.dtpDData_inputDt2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDData_inputDt2)
+        Me.tbxCodpiva = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxCodpiva)
+        Me.tbxNomeRap = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxNomeRap)
+        Me.dtpDataChiusura = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDataChiusura)
+        Me.dtpDataApprovazione = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDataApprovazione)
+        Me.dtpDataDeposito = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDataDeposito)
+        Me.cbxStatoRap = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cbxStatoRap)
+        Me.dtpDataFirma = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDataFirma)
 
     End Sub
 
@@ -1860,4 +1882,15 @@ Partial Class frm_FormGNL2
     Friend WithEvents btn_WordUploadtemp As System.Windows.Forms.Button
     Friend WithEvents TextBox14 As WebControl.WebTextBox
     Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tbxCodfisc As WebControl.WebTextBox
+    Friend WithEvents tbxNumRi As WebControl.WebTextBox
+    Friend WithEvents dtpDData_inputDt1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDData_inputDt2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tbxCodpiva As WebControl.WebTextBox
+    Friend WithEvents tbxNomeRap As WebControl.WebTextBox
+    Friend WithEvents dtpDataChiusura As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDataApprovazione As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDataDeposito As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cbxStatoRap As WebControl.WebTextBox
+    Friend WithEvents dtpDataFirma As System.Windows.Forms.DateTimePicker
 End Class

@@ -813,6 +813,15 @@ Partial Class frm_GenerateXml
         Me.Controls.Add(Me.dtp_constitutiondoc)
         Me.chk_Companyachted_Prev = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.chk_Companyachted_Prev)
+        Me.M3D_Signing = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.M3D_Signing)
+        Me.M3T_Address = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.M3T_Address)
+        Me.cmbfiscalendmonth = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbfiscalendmonth)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents M3D_Signing As WebControl.WebTextBox
+    Friend WithEvents M3T_Address As WebControl.WebTextBox
+    Friend WithEvents cmbfiscalendmonth As WebControl.WebCombo
 End Class

@@ -1054,6 +1054,102 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.datagrid_groupboard)
         Me.datagrid_Audreport = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.datagrid_Audreport)
+        Me.ColReportTag = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColReportTag)
+        Me.ColFootnoteName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColFootnoteName)
+        Me.ColFootReference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColFootReference)
+        Me.ColID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColID)
+        Me.ColRepTagId1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColRepTagId1)
+        Me.ColFootnoteName0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColFootnoteName0)
+        Me.ColReportTag1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColReportTag1)
+        Me.ColID1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColID1)
+        Me.ColHeaderTag = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColHeaderTag)
+        Me.ColHeadTagId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColHeadTagId)
+        Me.ColHeadingDesc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColHeadingDesc)
+        Me.TxtValue1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtValue1)
+        Me.TxtValue2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtValue2)
+        Me.GrpDetails = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.GrpDetails)
+        Me.TxtDetail1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtDetail1)
+        Me.TxtDetail2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtDetail2)
+        Me.CmbDetail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CmbDetail)
+        Me.ColCheck = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColCheck)
+        Me.ColValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColValue)
+        Me.ColRepText = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColRepText)
+        Me.ColRepTagId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ColRepTagId)
+        Me.tbContainerReport = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tbContainerReport)
+        Me.DataGridView1 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView1)
+        Me.CboType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CboType)
+        Me.last_fillingdate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.last_fillingdate)
+        Me.DataGridView2 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView2)
+        Me.DataGridView4 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView4)
+        Me.month_day_next = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.month_day_next)
+        Me.DT_datewor7_dueremun = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DT_datewor7_dueremun)
+        Me.checkdate_directors = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.checkdate_directors)
+        Me.combo_datedirectors = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.combo_datedirectors)
+        Me.DatePick_dateremun = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DatePick_dateremun)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents ColReportTag As WebControl.WebTextBox
+    Friend WithEvents ColFootnoteName As WebControl.WebTextBox
+    Friend WithEvents ColFootReference As WebControl.WebTextBox
+    Friend WithEvents ColID As WebControl.WebTextBox
+    Friend WithEvents ColRepTagId1 As WebControl.WebTextBox
+    Friend WithEvents ColFootnoteName0 As WebControl.WebTextBox
+    Friend WithEvents ColReportTag1 As WebControl.WebTextBox
+    Friend WithEvents ColID1 As WebControl.WebTextBox
+    Friend WithEvents ColHeaderTag As WebControl.WebTextBox
+    Friend WithEvents ColHeadTagId As WebControl.WebTextBox
+    Friend WithEvents ColHeadingDesc As WebControl.WebTextBox
+    Friend WithEvents TxtValue1 As WebControl.WebTextBox
+    Friend WithEvents TxtValue2 As WebControl.WebTextBox
+    Friend WithEvents GrpDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtDetail1 As WebControl.WebTextBox
+    Friend WithEvents TxtDetail2 As WebControl.WebTextBox
+    Friend WithEvents CmbDetail As WebControl.WebTextBox
+    Friend WithEvents ColCheck As WebControl.WebTextBox
+    Friend WithEvents ColValue As WebControl.WebTextBox
+    Friend WithEvents ColRepText As WebControl.WebTextBox
+    Friend WithEvents ColRepTagId As WebControl.WebTextBox
+    Friend WithEvents tbContainerReport As System.Windows.Forms.TabControl
+    Friend WithEvents DataGridView1 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents CboType As WebControl.WebCombo
+    Friend WithEvents last_fillingdate As WebControl.WebTextBox
+    Friend WithEvents DataGridView2 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents DataGridView4 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents month_day_next As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DT_datewor7_dueremun As System.Windows.Forms.DateTimePicker
+    Friend WithEvents checkdate_directors As System.Windows.Forms.DateTimePicker
+    Friend WithEvents combo_datedirectors As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DatePick_dateremun As System.Windows.Forms.DateTimePicker
 End Class

@@ -168,6 +168,8 @@ Partial Class frm_MGT7_NewOrUpdate
         Me.Controls.Add(Me.lvt)
         Me.lvs = New System.Windows.Forms.ListViewItem.ListViewSubItem()
         Me.Controls.Add(Me.lvs)
+        Me.lvt = New System.Windows.Forms.ListViewItem()
+        Me.Controls.Add(Me.lvt)
         Me.ResumeLayout(False)
 
     End Sub
@@ -181,4 +183,5 @@ Partial Class frm_MGT7_NewOrUpdate
     Friend WithEvents btn_update As System.Windows.Forms.Button
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lvt As System.Windows.Forms.ListViewItem
 End Class

@@ -1728,6 +1728,30 @@ Partial Class frm_ShareAllotment
         Me.SequanceNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
+        Me.txtCapitalAllot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCapitalAllot)
+        Me.txtCapitalAllotPrice = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCapitalAllotPrice)
+        Me.txtCapitalRemain = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCapitalRemain)
+        Me.pnlCapitalDetails = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlCapitalDetails)
+        Me.lnkCapitalPanel = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lnkCapitalPanel)
+        Me.btnEditItem = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnEditItem)
+        Me.btnDeleteItem = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDeleteItem)
+        Me.pnlFounder = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlFounder)
+        Me.pnlWasa2Mn = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlWasa2Mn)
+        Me.btnDeleteCapitalDetails = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnDeleteCapitalDetails)
+        Me.lnkFounderPanel = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lnkFounderPanel)
+        Me.Gv_List = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.Gv_List)
 
 End Sub
     Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
@@ -1837,4 +1861,16 @@ End Sub
     Friend WithEvents txtShareTotal As WebControl.WebTextBox
     Friend WithEvents chkAllotAll As System.Windows.Forms.CheckBox
     Friend WithEvents btnMoveUp As System.Windows.Forms.Button
+    Friend WithEvents txtCapitalAllot As WebControl.WebTextBox
+    Friend WithEvents txtCapitalAllotPrice As WebControl.WebTextBox
+    Friend WithEvents txtCapitalRemain As WebControl.WebTextBox
+    Friend WithEvents pnlCapitalDetails As System.Windows.Forms.Panel
+    Friend WithEvents lnkCapitalPanel As WebControl.WebTextBox
+    Friend WithEvents btnEditItem As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteItem As System.Windows.Forms.Button
+    Friend WithEvents pnlFounder As System.Windows.Forms.Panel
+    Friend WithEvents pnlWasa2Mn As System.Windows.Forms.Panel
+    Friend WithEvents btnDeleteCapitalDetails As System.Windows.Forms.Button
+    Friend WithEvents lnkFounderPanel As WebControl.WebTextBox
+    Friend WithEvents Gv_List As GenericDataGridView.GenericDataGridView
 End Class

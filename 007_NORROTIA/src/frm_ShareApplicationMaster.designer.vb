@@ -706,6 +706,144 @@ Partial Class frm_ShareApplicationMaster
         Me.Controls.Add(Me.lv_shr)
         Me.lv_inpt = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lv_inpt)
+        Me.cmbAllotmentList = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAllotmentList)
+        Me.cmbModeDetails = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbModeDetails)
+        Me.cmbStockExchange = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbStockExchange)
+        Me.cmbBack = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbBack)
+        Me.mtb_MainKouza_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mtb_MainKouza_1)
+        Me.cml_DefaultSet = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cml_DefaultSet)
+        Me.optDirector = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optDirector)
+        Me.Optothers = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Optothers)
+        Me.txtCIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCIN)
+        Me.txtUniqueid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtUniqueid)
+        Me.txtOtherApplcatname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherApplcatname)
+        Me.txtPanNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPanNo)
+        Me.txtFatherGurdName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFatherGurdName)
+        Me.cml_occupation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cml_occupation)
+        Me.cml_Qualification = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cml_Qualification)
+        Me.cml_Nationality = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cml_Nationality)
+        Me.optMinouryes = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optMinouryes)
+        Me.optnominoN = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.optnominoN)
+        Me.txtGurdname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtGurdname)
+        Me.txtAppadd1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAppadd1)
+        Me.txtAppadd2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAppadd2)
+        Me.cmlcountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmlcountry)
+        Me.cmlstate = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmlstate)
+        Me.cml_District = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cml_District)
+        Me.txtArea = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtArea)
+        Me.txtpin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpin)
+        Me.txtTeletxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTeletxt)
+        Me.dateapplication = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateapplication)
+        Me.optJointApply = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optJointApply)
+        Me.txtJointName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtJointName)
+        Me.optJointNo = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optJointNo)
+        Me.txtNominee = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNominee)
+        Me.dateofNomination = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateofNomination)
+        Me.txtNomineeAdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNomineeAdd)
+        Me.txtDPNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDPNo)
+        Me.txtCustomeId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCustomeId)
+        Me.cmlcategoryofshare = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmlcategoryofshare)
+        Me.cmlmodeofshareheld = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmlmodeofshareheld)
+        Me.txtSharesApplied = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSharesApplied)
+        Me.txtPremium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPremium)
+        Me.txtAmtPayable = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmtPayable)
+        Me.txtAmtPaid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmtPaid)
+        Me.txtAmtDue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmtDue)
+        Me.cml_CandidateType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cml_CandidateType)
+        Me.cml_Director = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cml_Director)
+        Me.txtApplicantFolioNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtApplicantFolioNo)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents cmbAllotmentList As WebControl.WebCombo
+    Friend WithEvents cmbModeDetails As WebControl.WebCombo
+    Friend WithEvents cmbStockExchange As WebControl.WebCombo
+    Friend WithEvents cmbBack As WebControl.WebCombo
+    Friend WithEvents mtb_MainKouza_1 As WebControl.WebTextBox
+    Friend WithEvents cml_DefaultSet As WebControl.WebCombo
+    Friend WithEvents optDirector As WebControl.WebRadioButton
+    Friend WithEvents Optothers As WebControl.WebCheckBox
+    Friend WithEvents txtCIN As WebControl.WebTextBox
+    Friend WithEvents txtUniqueid As WebControl.WebTextBox
+    Friend WithEvents txtOtherApplcatname As WebControl.WebTextBox
+    Friend WithEvents txtPanNo As WebControl.WebTextBox
+    Friend WithEvents txtFatherGurdName As WebControl.WebTextBox
+    Friend WithEvents cml_occupation As WebControl.WebCombo
+    Friend WithEvents cml_Qualification As WebControl.WebCombo
+    Friend WithEvents cml_Nationality As WebControl.WebCombo
+    Friend WithEvents optMinouryes As WebControl.WebRadioButton
+    Friend WithEvents optnominoN As WebControl.WebCheckBox
+    Friend WithEvents txtGurdname As WebControl.WebTextBox
+    Friend WithEvents txtAppadd1 As WebControl.WebTextBox
+    Friend WithEvents txtAppadd2 As WebControl.WebTextBox
+    Friend WithEvents cmlcountry As WebControl.WebCombo
+    Friend WithEvents cmlstate As WebControl.WebCombo
+    Friend WithEvents cml_District As WebControl.WebTextBox
+    Friend WithEvents txtArea As WebControl.WebTextBox
+    Friend WithEvents txtpin As WebControl.WebTextBox
+    Friend WithEvents txtTeletxt As WebControl.WebTextBox
+    Friend WithEvents dateapplication As System.Windows.Forms.DateTimePicker
+    Friend WithEvents optJointApply As WebControl.WebRadioButton
+    Friend WithEvents txtJointName As WebControl.WebTextBox
+    Friend WithEvents optJointNo As WebControl.WebRadioButton
+    Friend WithEvents txtNominee As WebControl.WebTextBox
+    Friend WithEvents dateofNomination As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtNomineeAdd As WebControl.WebTextBox
+    Friend WithEvents txtDPNo As WebControl.WebTextBox
+    Friend WithEvents txtCustomeId As WebControl.WebTextBox
+    Friend WithEvents cmlcategoryofshare As WebControl.WebCombo
+    Friend WithEvents cmlmodeofshareheld As WebControl.WebCombo
+    Friend WithEvents txtSharesApplied As WebControl.WebTextBox
+    Friend WithEvents txtPremium As WebControl.WebTextBox
+    Friend WithEvents txtAmtPayable As WebControl.WebTextBox
+    Friend WithEvents txtAmtPaid As WebControl.WebTextBox
+    Friend WithEvents txtAmtDue As WebControl.WebTextBox
+    Friend WithEvents cml_CandidateType As WebControl.WebCombo
+    Friend WithEvents cml_Director As WebControl.WebTextBox
+    Friend WithEvents txtApplicantFolioNo As WebControl.WebTextBox
 End Class

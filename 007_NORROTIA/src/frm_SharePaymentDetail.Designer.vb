@@ -1074,6 +1074,40 @@ Partial Class frm_SharePaymentDetail
         Me.AmountPaid = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.rdoNewIssue = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.rdoNewIssue)
+        Me.rdoExistingIssue = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.rdoExistingIssue)
+        Me.pnlIssueDetail = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlIssueDetail)
+        Me.lblIssueType = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblIssueType)
+        Me.btnAllotmentStatus = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAllotmentStatus)
+        Me.txtTotalCalPrice = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotalCalPrice)
+        Me.cmbAuthCapitalNo = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAuthCapitalNo)
+        Me.txtOtherAllotedDate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherAllotedDate)
+        Me.dtpOtherAllotedDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpOtherAllotedDate)
+        Me.txtPrice = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPrice)
+        Me.txtPremium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPremium)
+        Me.grdAdvance_sharemonthly = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_sharemonthly)
+        Me.grdAdvance_othershare = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_othershare)
+        Me.grdAdvance_Loan_Interest = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_Loan_Interest)
+        Me.grdAdvance_Life_Insurance = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_Life_Insurance)
+        Me.grdAdvance_Other_Insurance = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_Other_Insurance)
+        Me.grdAdvance_Total = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grdAdvance_Total)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1158,4 +1192,21 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents rdoAltNP_PayDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents rdoAltNP_PayFlagDate1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents rdoAltNP_PayFlagDate2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdoNewIssue As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdoExistingIssue As System.Windows.Forms.DateTimePicker
+    Friend WithEvents pnlIssueDetail As System.Windows.Forms.Panel
+    Friend WithEvents lblIssueType As System.Windows.Forms.Label
+    Friend WithEvents btnAllotmentStatus As System.Windows.Forms.Button
+    Friend WithEvents txtTotalCalPrice As WebControl.WebTextBox
+    Friend WithEvents cmbAuthCapitalNo As WebControl.WebCombo
+    Friend WithEvents txtOtherAllotedDate As WebControl.WebTextBox
+    Friend WithEvents dtpOtherAllotedDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtPrice As WebControl.WebTextBox
+    Friend WithEvents txtPremium As WebControl.WebTextBox
+    Friend WithEvents grdAdvance_sharemonthly As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_othershare As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_Loan_Interest As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_Life_Insurance As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_Other_Insurance As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_Total As System.Windows.Forms.DataGridView
 End Class

@@ -2378,6 +2378,16 @@ Partial Class frm_XMLGen20B
         Me.Controls.Add(Me.Label13)
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label12)
+        Me.Cb_district = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cb_district)
+        Me.Cb_whthr_resdnt = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cb_whthr_resdnt)
+        Me.dtp_prev_bal_sheet_dt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_prev_bal_sheet_dt)
+        Me.dtp_start_date = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_start_date)
+        Me.dtp_enddate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_enddate)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2398,4 +2408,9 @@ Partial Class frm_XMLGen20B
     Friend WithEvents rb_Organi_Yes As System.Windows.Forms.RadioButton
     Friend WithEvents rb_nubru_Yes As System.Windows.Forms.RadioButton
     Friend WithEvents btn_Refresh As System.Windows.Forms.Button
+    Friend WithEvents Cb_district As WebControl.WebCombo
+    Friend WithEvents Cb_whthr_resdnt As WebControl.WebCombo
+    Friend WithEvents dtp_prev_bal_sheet_dt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_start_date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_enddate As System.Windows.Forms.DateTimePicker
 End Class

@@ -1665,6 +1665,138 @@ Partial Class frm_issuedcaptial
         Me.Controls.Add(Me.Label25)
         Me.cmb_Typeofshares = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmb_Typeofshares)
+        Me.txtsharesallotpaidatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsharesallotpaidatpar)
+        Me.txtsharesallotpaidpremium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsharesallotpaidpremium)
+        Me.ckbdateofallotment = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.ckbdateofallotment)
+        Me.cmbauthorizcapital = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbauthorizcapital)
+        Me.txtNumerofsharesissued = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNumerofsharesissued)
+        Me.txttotalNumerofsharesissued = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttotalNumerofsharesissued)
+        Me.txtfullaidupatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfullaidupatpar)
+        Me.txtfullaidupatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfullaidupatprem)
+        Me.txtshareappamtatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtshareappamtatpar)
+        Me.txtshareappamtatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtshareappamtatprem)
+        Me.txtallotamtatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtallotamtatpar)
+        Me.txtallotamtatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtallotamtatprem)
+        Me.txtcallInstAmtatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallInstAmtatpar)
+        Me.txtcallInstAmtatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallInstAmtatprem)
+        Me.txtcallIIInstamtatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallIIInstamtatpar)
+        Me.txtcallIIInstamtatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallIIInstamtatprem)
+        Me.txtcallIIIInstamtatpar = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallIIIInstamtatpar)
+        Me.txtcallIIIInstamtatprem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcallIIIInstamtatprem)
+        Me.txtprofitandloss = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtprofitandloss)
+        Me.txtsecuritiespremiumacc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsecuritiespremiumacc)
+        Me.lvwshrsdetails = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvwshrsdetails)
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label40)
+        Me.txtaccinfo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtaccinfo)
+        Me.txtrefno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtrefno)
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label38)
+        Me.txtdeclaredby = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtdeclaredby)
+        Me.txtcoraddr = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcoraddr)
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label36)
+        Me.txtwithname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtwithname)
+        Me.txtconfirmedby = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtconfirmedby)
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label32)
+        Me.txtdecno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtdecno)
+        Me.txtwithid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtwithid)
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label29)
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label28)
+        Me.datewithag = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.datewithag)
+        Me.dateauthor = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.dateauthor)
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label33)
+        Me.cmbAuthoredSign = New WebControl.WebComboBox()
+        Me.Controls.Add(Me.cmbAuthoredSign)
+        Me.txtfacno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfacno)
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label30)
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label37)
+        Me.cmdnew = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.cmdnew)
+        Me.lblphone = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lblphone)
+        Me.cmdRemove = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdRemove)
+        Me.cmdsave = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.cmdsave)
+        Me.lvw_main = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_main)
+        Me.UnauditeClose = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UnauditeClose)
+        Me.AuditeClose = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.AuditeClose)
+        Me.W23CXBRL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.W23CXBRL)
+        Me.TFBCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TFBCode)
+        Me.CloseName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CloseName)
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label39)
+        Me.cmbauthor = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbauthor)
+        Me.Label73 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label73)
+        Me.txtdeclaration = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtdeclaration)
+        Me.txtnotes = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnotes)
+        Me.txtresolver = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtresolver)
+        Me.txtassumptions = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtassumptions)
+        Me.txtcustodian = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcustodian)
+        Me.txtcourtplace = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcourtplace)
+        Me.txtcourt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcourt)
+        Me.txtfshownames = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfshownames)
+        Me.txtfmangernames = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfmangernames)
+        Me.txtfadd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfadd)
+        Me.txtfaccname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfaccname)
 
     End Sub
     Friend WithEvents shareallotfixbt As System.Windows.Forms.Button
@@ -1681,4 +1813,70 @@ Partial Class frm_issuedcaptial
     Friend WithEvents pn_txt_OthersControl As WebControl.WebTextBox
     Friend WithEvents pn_txt_BalanceasatPreviousYear As WebControl.WebTextBox
     Friend WithEvents cmb_TypeCategoriesColumnheader As WebControl.WebComboBox
+    Friend WithEvents txtsharesallotpaidatpar As WebControl.WebTextBox
+    Friend WithEvents txtsharesallotpaidpremium As WebControl.WebTextBox
+    Friend WithEvents ckbdateofallotment As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbauthorizcapital As WebControl.WebCombo
+    Friend WithEvents txtNumerofsharesissued As WebControl.WebTextBox
+    Friend WithEvents txttotalNumerofsharesissued As WebControl.WebTextBox
+    Friend WithEvents txtfullaidupatpar As WebControl.WebTextBox
+    Friend WithEvents txtfullaidupatprem As WebControl.WebTextBox
+    Friend WithEvents txtshareappamtatpar As WebControl.WebTextBox
+    Friend WithEvents txtshareappamtatprem As WebControl.WebTextBox
+    Friend WithEvents txtallotamtatpar As WebControl.WebTextBox
+    Friend WithEvents txtallotamtatprem As WebControl.WebTextBox
+    Friend WithEvents txtcallInstAmtatpar As WebControl.WebTextBox
+    Friend WithEvents txtcallInstAmtatprem As WebControl.WebTextBox
+    Friend WithEvents txtcallIIInstamtatpar As WebControl.WebTextBox
+    Friend WithEvents txtcallIIInstamtatprem As WebControl.WebTextBox
+    Friend WithEvents txtcallIIIInstamtatpar As WebControl.WebTextBox
+    Friend WithEvents txtcallIIIInstamtatprem As WebControl.WebTextBox
+    Friend WithEvents txtprofitandloss As WebControl.WebTextBox
+    Friend WithEvents txtsecuritiespremiumacc As WebControl.WebTextBox
+    Friend WithEvents lvwshrsdetails As System.Windows.Forms.ListView
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents txtaccinfo As WebControl.WebTextBox
+    Friend WithEvents txtrefno As WebControl.WebTextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtdeclaredby As WebControl.WebTextBox
+    Friend WithEvents txtcoraddr As WebControl.WebTextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents txtwithname As WebControl.WebTextBox
+    Friend WithEvents txtconfirmedby As WebControl.WebTextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txtdecno As WebControl.WebTextBox
+    Friend WithEvents txtwithid As WebControl.WebTextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents datewithag As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dateauthor As WebControl.WebTextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents cmbAuthoredSign As WebControl.WebComboBox
+    Friend WithEvents txtfacno As WebControl.WebTextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents cmdnew As WebControl.WebCheckBox
+    Friend WithEvents lblphone As WebControl.WebTextBox
+    Friend WithEvents cmdRemove As System.Windows.Forms.Button
+    Friend WithEvents cmdsave As WebControl.WebCheckBox
+    Friend WithEvents lvw_main As System.Windows.Forms.ListView
+    Friend WithEvents UnauditeClose As WebControl.WebTextBox
+    Friend WithEvents AuditeClose As WebControl.WebTextBox
+    Friend WithEvents W23CXBRL As WebControl.WebTextBox
+    Friend WithEvents TFBCode As WebControl.WebTextBox
+    Friend WithEvents CloseName As WebControl.WebTextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents cmbauthor As WebControl.WebCombo
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents txtdeclaration As WebControl.WebTextBox
+    Friend WithEvents txtnotes As WebControl.WebTextBox
+    Friend WithEvents txtresolver As WebControl.WebTextBox
+    Friend WithEvents txtassumptions As WebControl.WebTextBox
+    Friend WithEvents txtcustodian As WebControl.WebTextBox
+    Friend WithEvents txtcourtplace As WebControl.WebTextBox
+    Friend WithEvents txtcourt As WebControl.WebTextBox
+    Friend WithEvents txtfshownames As WebControl.WebTextBox
+    Friend WithEvents txtfmangernames As WebControl.WebTextBox
+    Friend WithEvents txtfadd As WebControl.WebTextBox
+    Friend WithEvents txtfaccname As WebControl.WebTextBox
 End Class

@@ -1562,4 +1562,22 @@ Partial Public Class uc_MdiMain
     Friend WithEvents BTN_XBRL_UP As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents highlights As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents copyright As System.Windows.Forms.ToolStripMenuItem
+    ' The screens this window opens, kept between clicks so a click reuses a live one.
+    Private frm_FinancialTagging_23AC As frm_FinancialTaggingAOC4
+    Private frmGenerateMGTA7 As Frm_genrateMGT7
+    Private frmBoardMeet As Frm_BoaeMeeting
+    Private frmForm8 As frm_Form8
+    Private frmForm2 As frm_Form2
+    Private frm_AccTypeHolderMaster As frm_AccountType
+    Private frmDetailswrtCompanies As frm_DetailswrtCompaniesNew
+    Private frmAOC4Sign As formAOC4
+    Private frmGenerateXML_23ACANew As frm_GenerateXML23ACANew
+    Private frmGenerateXml As frm_GenerateXmlNew
+    Private frmCommitee As Frm_CommiteeMaster
+    Private frmShareHolder As Frm_ShareHolding
+    Private frmADDI As Additionaldetails
+    Private frmDebenturesTransfer As DebenturesTransfer
+    Private frmForm17 As frm_Form17
+    Private frmForm5 As frm_Form5
+    Private xbs As System.ComponentModel.IContainer
 End Class
