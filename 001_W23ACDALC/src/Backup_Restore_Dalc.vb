@@ -106,7 +106,7 @@ Public Class Backup_Restore_Dalc
             ' Reached even when the inner Try failed, so folder.txt is written to Temp before
             ' zipping whenever the outer Try gets this far.
             File.WriteAllText(Application.StartupPath & "\Temp\" & "folder.txt", "this is only for house keeping purpose,please don't delete it to take incrimental backup")
-            Dim oZip As Object = New WebControlCS.ClsZip32
+            Dim oZip As New WebControlCS.ClsZip32
             Try
                 ' Zips the companyID folder (the XML and 01.mdb), not Temp. The archive lands in
                 ' Temp, where Get_Dbbackupzip reads it.

@@ -12,7 +12,8 @@ Partial Public Class ConClass
     ''' <summary>
     ''' The DALC hands GetDataSet shortened query texts beside the name of the table to fill: ""
     ''' or "*" (all of that table), a clause starting with WHERE or ORDER BY (on that table), a
-    ''' table name followed by a clause ("CompanyList where id = 5"), a select list with its FROM
+    ''' table name followed by a clause ("CompanyList where id = 5"), a bare condition on that table
+    ''' ("GroupName LIKE 'x'"), a select list with its FROM
     ''' ("x.*, y from T ...") or one table's columns ("T.*"). Each is completed to a full SELECT
     ''' here; a full statement or a bare table name goes on unchanged.
     ''' </summary>
@@ -28,6 +29,8 @@ Partial Public Class ConClass
         Dim firstWord As String = lower.Split(New Char() {" "c, vbTab(0)}, 2)(0)
         Dim rest As String = If(q.Length > firstWord.Length, lower.Substring(firstWord.Length).TrimStart, "")
         If rest.StartsWith("where ") OrElse rest.StartsWith("order by ") Then Return "SELECT * FROM " & q
+        ' A bare condition on that table ("GroupName LIKE 'x'").
+        If System.Text.RegularExpressions.Regex.IsMatch(rest, "^(like |=|<|>|in ?\(|is |between |not )") Then Return "SELECT * FROM " & t & " WHERE " & q
         If lower.Contains(" from ") Then Return "SELECT " & q
         If q.EndsWith(".*") AndAlso Not q.Contains(",") Then Return "SELECT " & q & " FROM " & q.Substring(0, q.Length - 2)
         Return q

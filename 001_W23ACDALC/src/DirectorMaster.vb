@@ -154,6 +154,7 @@ Public Class DirectorMaster
             ' rolls back every director in the call.
             If Me.webexception.Message = Messages.RecordInserted Then
                 Dim call_Commit As Boolean = objConnect.Commit()
+                status = True
             Else
                 Dim call_RollBack As Boolean = objConnect.RollBack()
                 status = False
@@ -254,6 +255,7 @@ Public Class DirectorMaster
             ' every row inserted by this call.
             If Me.webexception.Message = Messages.RecordInserted Then
                 objConnect.Commit()
+                status = True
             Else
                 Dim call_RollBack As Boolean = objConnect.RollBack()
                 status = False
@@ -659,6 +661,7 @@ Public Class DirectorMaster
             ' Commits only on RecordInserted; otherwise both updates are rolled back together.
             If Me.webexception.Message = Messages.RecordInserted Then
                 objConnect.Commit()
+                status = True
             Else
                 objConnect.RollBack()
                 status = False
@@ -723,6 +726,7 @@ Public Class DirectorMaster
             ' other Message rolls back the detail row as well.
             If Me.webexception.Message = Messages.RecordInserted Then
                 objConnect.Commit()
+                status = True
 
             Else
                 objConnect.RollBack()

@@ -145,6 +145,7 @@ Public Class GroupMaster_DALC
             ' to happen.
             If (m_BrasatiaException.Message = DBConstants.DB_SUCCESS) Then
                 con.Commit()
+                bLoginRoleInsertStatus = True
             Else
                 con.RollBack()
                 bLoginRoleInsertStatus = False
@@ -200,6 +201,7 @@ Public Class GroupMaster_DALC
         Finally
             If (m_BrasatiaException.Message = DBConstants.DB_SUCCESS) Then
                 con.Commit()
+                bLoginRoleInsertStatus = True
             Else
                 con.RollBack()
                 bLoginRoleInsertStatus = False

@@ -1700,6 +1700,90 @@ Partial Class DirectorMasterAddidtionldetails
         Me.Controls.Add(Me.cmb_snide)
         Me.TextBox47 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox47)
+        Me.txtBirthplace = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBirthplace)
+        Me.optBritishCitizen = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optBritishCitizen)
+        Me.optforeignCitizen = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.optforeignCitizen)
+        Me.chkLimited = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkLimited)
+        Me.optResident = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optResident)
+        Me.optNonResident = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optNonResident)
+        Me.optSold = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optSold)
+        Me.optAllotment = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optAllotment)
+        Me.txtFahtherFName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFahtherFName)
+        Me.txtFahtherLName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFahtherLName)
+        Me.txtFahtherMidName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFahtherMidName)
+        Me.cmbCertificateNames = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCertificateNames)
+        Me.txtDirectorAddressD1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressD1)
+        Me.txtDirectorAddressD2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressD2)
+        Me.txtDirectorAddressD3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressD3)
+        Me.txtDirectorAddressD4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressD4)
+        Me.txtDirectorAddressD5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressD5)
+        Me.txtDirectorAddressT1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressT1)
+        Me.txtDirectorAddressT2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressT2)
+        Me.txtDirectorAddressT3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirectorAddressT3)
+        Me.cmbStateName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbStateName)
+        Me.lstvwDirector = New WebControl.WebCombo()
+        Me.Controls.Add(Me.lstvwDirector)
+        Me.TextBox6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox6)
+        Me.chkcor = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkcor)
+        Me.CheckBox3 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox3)
+        Me.CheckBox1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox1)
+        Me.CheckBox5 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox5)
+        Me.CheckBox6 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox6)
+        Me.CheckBox7 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CheckBox7)
+        Me.TxtLand = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtLand)
+        Me.txtflatno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtflatno)
+        Me.txtflatname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtflatname)
+        Me.txtpincode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpincode)
+        Me.TxtBldgName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtBldgName)
+        Me.txtBNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBNo)
+        Me.TxtBSN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtBSN)
+        Me.TxtStreet = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtStreet)
+        Me.TxtCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtCode)
+        Me.dgpincode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.dgpincode)
+        Me.TxtLocality = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtLocality)
+        Me.cmbstate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbstate)
+        Me.cmbtitle = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbtitle)
     End Sub
     Friend WithEvents btnLastSAVE As System.Windows.Forms.Button
     Friend WithEvents cmbCountry As WebControl.WebCombo
@@ -1714,4 +1798,46 @@ Partial Class DirectorMasterAddidtionldetails
     Friend WithEvents TextBox1 As WebControl.WebTextBox
     Friend WithEvents cmb_snide As WebControl.WebCombo
     Friend WithEvents TextBox47 As WebControl.WebTextBox
+    Friend WithEvents txtBirthplace As WebControl.WebTextBox
+    Friend WithEvents optBritishCitizen As WebControl.WebRadioButton
+    Friend WithEvents optforeignCitizen As WebControl.WebCheckBox
+    Friend WithEvents chkLimited As WebControl.WebCheckBox
+    Friend WithEvents optResident As WebControl.WebRadioButton
+    Friend WithEvents optNonResident As WebControl.WebRadioButton
+    Friend WithEvents optSold As WebControl.WebRadioButton
+    Friend WithEvents optAllotment As WebControl.WebRadioButton
+    Friend WithEvents txtFahtherFName As WebControl.WebTextBox
+    Friend WithEvents txtFahtherLName As WebControl.WebTextBox
+    Friend WithEvents txtFahtherMidName As WebControl.WebTextBox
+    Friend WithEvents cmbCertificateNames As WebControl.WebCombo
+    Friend WithEvents txtDirectorAddressD1 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressD2 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressD3 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressD4 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressD5 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressT1 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressT2 As WebControl.WebTextBox
+    Friend WithEvents txtDirectorAddressT3 As WebControl.WebTextBox
+    Friend WithEvents cmbStateName As WebControl.WebCombo
+    Friend WithEvents lstvwDirector As WebControl.WebCombo
+    Friend WithEvents TextBox6 As WebControl.WebTextBox
+    Friend WithEvents chkcor As WebControl.WebCheckBox
+    Friend WithEvents CheckBox3 As WebControl.WebCheckBox
+    Friend WithEvents CheckBox1 As WebControl.WebCheckBox
+    Friend WithEvents CheckBox5 As WebControl.WebCheckBox
+    Friend WithEvents CheckBox6 As WebControl.WebCheckBox
+    Friend WithEvents CheckBox7 As WebControl.WebCheckBox
+    Friend WithEvents TxtLand As WebControl.WebTextBox
+    Friend WithEvents txtflatno As WebControl.WebTextBox
+    Friend WithEvents txtflatname As WebControl.WebTextBox
+    Friend WithEvents txtpincode As WebControl.WebTextBox
+    Friend WithEvents TxtBldgName As WebControl.WebTextBox
+    Friend WithEvents txtBNo As WebControl.WebTextBox
+    Friend WithEvents TxtBSN As WebControl.WebTextBox
+    Friend WithEvents TxtStreet As WebControl.WebTextBox
+    Friend WithEvents TxtCode As WebControl.WebTextBox
+    Friend WithEvents dgpincode As WebControl.WebTextBox
+    Friend WithEvents TxtLocality As WebControl.WebTextBox
+    Friend WithEvents cmbstate As WebControl.WebTextBox
+    Friend WithEvents cmbtitle As WebControl.WebCombo
 End Class

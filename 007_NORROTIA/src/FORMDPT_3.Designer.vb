@@ -717,6 +717,130 @@ Partial Class FORMDPT_3
         Me.__n1d2e36c0b4cdd850e7b387b3 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__n1d2e36c0b4cdd850e7b387b3)
         Me.resdil = New System.Windows.Forms.DialogResult()
+        Me.DTT3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTT3)
+        Me.cbTaxOffice_01_02_BagianA = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbTaxOffice_01_02_BagianA)
+        Me.tbl_01_31m_1_2_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbl_01_31m_1_2_3)
+        Me.tbl_01_33_1_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbl_01_33_1_2)
+        Me.n2d37035d29adb13da1bc43a5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n2d37035d29adb13da1bc43a5)
+        Me.ne52d9c508c502347344d8c07 = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.ne52d9c508c502347344d8c07)
+        Me.nf25a3ecbac0116fdbb747757 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nf25a3ecbac0116fdbb747757)
+        Me.n690ba5b8a42559f61d848e99 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n690ba5b8a42559f61d848e99)
+        Me.n2d8a2f07b3508ed650e91220 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n2d8a2f07b3508ed650e91220)
+        Me.n332078622e9d44ebffd2e1df = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n332078622e9d44ebffd2e1df)
+        Me.nf5ced90fd1be73a76a863237 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nf5ced90fd1be73a76a863237)
+        Me.nee3747da99ef96634d147b4b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nee3747da99ef96634d147b4b)
+        Me.nab897fbdedfa502b2d839b6a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nab897fbdedfa502b2d839b6a)
+        Me.n4a64a107f0cb32536e5bce6c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n4a64a107f0cb32536e5bce6c)
+        Me.n2f0fd1e89b8de1d57292742e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n2f0fd1e89b8de1d57292742e)
+        Me.n01ba4719c80b6fe911b091a7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n01ba4719c80b6fe911b091a7)
+        Me.n9c85ae29c8bdc4831e0bebe9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n9c85ae29c8bdc4831e0bebe9)
+        Me.n7cb7c4547cf2653590d7a9ac = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n7cb7c4547cf2653590d7a9ac)
+        Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n57a811f1ed181bb2fd2786c1)
+        Me.n8cbe9b40a9caad8751f0d148 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n8cbe9b40a9caad8751f0d148)
+        Me.n5c6037e17112ad2502ced33a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n5c6037e17112ad2502ced33a)
+        Me.nf9535535516e208e35e9c0e7 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.nf9535535516e208e35e9c0e7)
+        Me.n70e34c863b2cd26829ca7eaf = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n70e34c863b2cd26829ca7eaf)
+        Me.n5afca95c7d5190420fa373fe = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n5afca95c7d5190420fa373fe)
+        Me.n60f36778672960a29dea1793 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n60f36778672960a29dea1793)
+        Me.n6c166939bbd94a6b63f83d11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n6c166939bbd94a6b63f83d11)
+        Me.n4a095b18e3bbcbddb68389e0 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.n4a095b18e3bbcbddb68389e0)
+        Me.nddc33e37775dda87f02e504e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nddc33e37775dda87f02e504e)
+        Me.nce175b867a1e88f9a5799858 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.nce175b867a1e88f9a5799858)
+        Me.n8655173af1ec080de2dae0c6 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.n8655173af1ec080de2dae0c6)
+        Me.ncc3b39181a7b3677e834cc35 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ncc3b39181a7b3677e834cc35)
+        Me.n39d286a801db89a2f9790778 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n39d286a801db89a2f9790778)
+        Me.n05565904fe65aa6c49626e54 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n05565904fe65aa6c49626e54)
+        Me.nab34c342b3b99152861b162b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nab34c342b3b99152861b162b)
+        Me.nae73cbf5ed35a09a919057d9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nae73cbf5ed35a09a919057d9)
+        Me.na8d5dd63fba471ebcb1f3e8f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.na8d5dd63fba471ebcb1f3e8f)
+        Me.n0ce3940bebf2b22a5d2108ec = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n0ce3940bebf2b22a5d2108ec)
+        Me.ne52a17ac92fe77c8d553d5a4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ne52a17ac92fe77c8d553d5a4)
+        Me.n9eefa461c6e7babd740914c9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n9eefa461c6e7babd740914c9)
+        Me.nb0dc5c381a7c21a3fa9fdc2b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nb0dc5c381a7c21a3fa9fdc2b)
+        Me.__n2d37035d29adb13da1bc43a5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2d37035d29adb13da1bc43a5)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents FThread As frm_wait
+    Friend WithEvents DTT3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cbTaxOffice_01_02_BagianA As WebControl.WebCombo
+    Friend WithEvents tbl_01_31m_1_2_3 As WebControl.WebTextBox
+    Friend WithEvents tbl_01_33_1_2 As WebControl.WebTextBox
+    Friend WithEvents n2d37035d29adb13da1bc43a5 As WebControl.WebTextBox
+    Friend WithEvents ne52d9c508c502347344d8c07 As System.Windows.Forms.TabControl
+    Friend WithEvents nf25a3ecbac0116fdbb747757 As WebControl.WebTextBox
+    Friend WithEvents n690ba5b8a42559f61d848e99 As WebControl.WebTextBox
+    Friend WithEvents n2d8a2f07b3508ed650e91220 As WebControl.WebTextBox
+    Friend WithEvents n332078622e9d44ebffd2e1df As WebControl.WebTextBox
+    Friend WithEvents nf5ced90fd1be73a76a863237 As WebControl.WebTextBox
+    Friend WithEvents nee3747da99ef96634d147b4b As WebControl.WebTextBox
+    Friend WithEvents nab897fbdedfa502b2d839b6a As WebControl.WebTextBox
+    Friend WithEvents n4a64a107f0cb32536e5bce6c As WebControl.WebTextBox
+    Friend WithEvents n2f0fd1e89b8de1d57292742e As WebControl.WebTextBox
+    Friend WithEvents n01ba4719c80b6fe911b091a7 As WebControl.WebTextBox
+    Friend WithEvents n9c85ae29c8bdc4831e0bebe9 As WebControl.WebTextBox
+    Friend WithEvents n7cb7c4547cf2653590d7a9ac As WebControl.WebTextBox
+    Friend WithEvents n57a811f1ed181bb2fd2786c1 As WebControl.WebTextBox
+    Friend WithEvents n8cbe9b40a9caad8751f0d148 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n5c6037e17112ad2502ced33a As WebControl.WebTextBox
+    Friend WithEvents nf9535535516e208e35e9c0e7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n70e34c863b2cd26829ca7eaf As WebControl.WebTextBox
+    Friend WithEvents n5afca95c7d5190420fa373fe As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n60f36778672960a29dea1793 As WebControl.WebTextBox
+    Friend WithEvents n6c166939bbd94a6b63f83d11 As WebControl.WebTextBox
+    Friend WithEvents n4a095b18e3bbcbddb68389e0 As WebControl.WebCheckBox
+    Friend WithEvents nddc33e37775dda87f02e504e As WebControl.WebTextBox
+    Friend WithEvents nce175b867a1e88f9a5799858 As WebControl.WebCheckBox
+    Friend WithEvents n8655173af1ec080de2dae0c6 As WebControl.WebCheckBox
+    Friend WithEvents ncc3b39181a7b3677e834cc35 As WebControl.WebTextBox
+    Friend WithEvents n39d286a801db89a2f9790778 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n05565904fe65aa6c49626e54 As WebControl.WebTextBox
+    Friend WithEvents nab34c342b3b99152861b162b As WebControl.WebTextBox
+    Friend WithEvents nae73cbf5ed35a09a919057d9 As WebControl.WebTextBox
+    Friend WithEvents na8d5dd63fba471ebcb1f3e8f As WebControl.WebTextBox
+    Friend WithEvents n0ce3940bebf2b22a5d2108ec As WebControl.WebTextBox
+    Friend WithEvents ne52a17ac92fe77c8d553d5a4 As WebControl.WebTextBox
+    Friend WithEvents n9eefa461c6e7babd740914c9 As WebControl.WebTextBox
+    Friend WithEvents nb0dc5c381a7c21a3fa9fdc2b As WebControl.WebTextBox
+    Friend WithEvents __n2d37035d29adb13da1bc43a5 As WebControl.WebTextBox
 End Class

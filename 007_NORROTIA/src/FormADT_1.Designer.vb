@@ -17,53 +17,15 @@ Partial Class FormADT_1
         Dim DataGridViewCellStyle29 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormADT_1))
         Me.pnlMain = New UIComponents.GradientPanel()
-        Me.btnPrint = New System.Windows.Forms.Button()
-        Me.btnPrint2 = New System.Windows.Forms.Button()
-        Me.tabMain = New System.Windows.Forms.TabControl()
         Me.tabTransactionView = New System.Windows.Forms.TabPage()
-        Me.grpTransaction = New System.Windows.Forms.GroupBox()
-        Me.dtpDate1 = New System.Windows.Forms.DateTimePicker()
-        Me.lblMandatory1 = New System.Windows.Forms.Label()
-        Me.cmbHidden = New WebControl.WebCombo()
-        Me.dtpDate2 = New System.Windows.Forms.DateTimePicker()
-        Me.lblMandatory2 = New System.Windows.Forms.Label()
-        Me.lblMandatory3 = New System.Windows.Forms.Label()
-        Me.lblMandatory4 = New System.Windows.Forms.Label()
-        Me.lblMandatory5 = New System.Windows.Forms.Label()
-        Me.lblSharePrice = New System.Windows.Forms.Label()
-        Me.lblMandatory6 = New System.Windows.Forms.Label()
-        Me.lblMandatory7 = New System.Windows.Forms.Label()
-        Me.lblUnrealisedGainLoss = New System.Windows.Forms.Label()
-        Me.lblMandatory8 = New System.Windows.Forms.Label()
-        Me.lblMandatory9 = New System.Windows.Forms.Label()
-        Me.lblMarketExchange = New System.Windows.Forms.Label()
-        Me.txtAmount = New WebControl.WebTextBox()
-        Me.lblLastTransactedPrice = New System.Windows.Forms.Label()
-        Me.lblMandatory10 = New System.Windows.Forms.Label()
-        Me.txtUnitHoldings = New WebControl.WebTextBox()
-        Me.lblMandatory11 = New System.Windows.Forms.Label()
-        Me.lblUnitHoldings = New System.Windows.Forms.Label()
-        Me.grpOption5 = New System.Windows.Forms.GroupBox()
         Me.rdoLong5 = New System.Windows.Forms.RadioButton()
         Me.rdoShort5 = New System.Windows.Forms.RadioButton()
-        Me.lblLongShortPosition = New System.Windows.Forms.Label()
-        Me.lblMandatory12 = New System.Windows.Forms.Label()
-        Me.grpOption4 = New System.Windows.Forms.GroupBox()
         Me.rdoLong4 = New System.Windows.Forms.RadioButton()
         Me.rdoShort4 = New System.Windows.Forms.RadioButton()
-        Me.lblUnitsExpired = New System.Windows.Forms.Label()
-        Me.txtUnitsExpired = New WebControl.WebTextBox()
-        Me.grpOption3 = New System.Windows.Forms.GroupBox()
         Me.rdoLong3 = New System.Windows.Forms.RadioButton()
         Me.rdoShort3 = New System.Windows.Forms.RadioButton()
-        Me.grpOption2 = New System.Windows.Forms.GroupBox()
         Me.rdoLong2 = New System.Windows.Forms.RadioButton()
         Me.rdoShort2 = New System.Windows.Forms.RadioButton()
-        Me.lblCustomerMargins = New System.Windows.Forms.Label()
-        Me.lblAmountSettled = New System.Windows.Forms.Label()
-        Me.lblUnitsInvolved = New System.Windows.Forms.Label()
-        Me.txtUnitsInvolved = New WebControl.WebTextBox()
-        Me.lblMandatory13 = New System.Windows.Forms.Label()
         Me.dgvCustomers = New GenericDataGridView.GenericDataGridView(Me.components)
         Me.colSelect = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.colAccNum = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -74,25 +36,8 @@ Partial Class FormADT_1
         Me.colClientDetails = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.colClientReferenceNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colTransactionStatus = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.txtHidden = New WebControl.WebTextBox()
-        Me.lblAccountNo = New System.Windows.Forms.Label()
-        Me.dtpLockDateFrom = New System.Windows.Forms.DateTimePicker()
-        Me.dtpLockDateTo = New System.Windows.Forms.DateTimePicker()
-        Me.lblLockDateFrom = New System.Windows.Forms.Label()
-        Me.lblLockDateTo = New System.Windows.Forms.Label()
-        Me.lblLocked = New System.Windows.Forms.Label()
-        Me.lblCurrency = New System.Windows.Forms.Label()
-        Me.lblSellerPurchaser = New System.Windows.Forms.Label()
-        Me.grpOption1 = New System.Windows.Forms.GroupBox()
         Me.rdoLong1 = New System.Windows.Forms.RadioButton()
         Me.rdoShort1 = New System.Windows.Forms.RadioButton()
-        Me.btnReport = New System.Windows.Forms.Button()
-        Me.lblRockDatabase = New System.Windows.Forms.Label()
-        Me.lblTrsDatabase = New System.Windows.Forms.Label()
-        Me.lblSmartDatabase = New System.Windows.Forms.Label()
-        Me.btnSaveAndExit = New System.Windows.Forms.Button()
-        Me.btnExit = New System.Windows.Forms.Button()
-        Me.bgwWorker = New System.ComponentModel.BackgroundWorker()
         Me.cmsGrid = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuRemoveCustomer = New System.Windows.Forms.ToolStripMenuItem()
         Me.pnlMain.SuspendLayout()
@@ -1242,11 +1187,6 @@ Partial Class FormADT_1
         Me.Controls.Add(Me.Btn_Checklist)
         Me.Toolstripbtn_Version = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Toolstripbtn_Version)
-        Me.bgwWorker = New System.ComponentModel.BackgroundWorker()
-        Me.txtUnitsInvolved = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtUnitsInvolved)
-        Me.dgvCustomers = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.dgvCustomers)
         Me.GradientPanel2 = New UIComponents.GradientPanel()
         Me.btn_GeneratePDF = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_GeneratePDF)
@@ -1391,158 +1331,72 @@ Partial Class FormADT_1
         Me.Controls.Add(Me.btn_UplTemp)
         Me.CheckBox37 = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.CheckBox37)
-        Me.tabTransactionView = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.tabTransactionView)
-        Me.dtpLockDateFrom = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtpLockDateFrom)
-        Me.dtpLockDateTo = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtpLockDateTo)
-        Me.grpTransaction = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpTransaction)
-        Me.lblLockDateFrom = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblLockDateFrom)
-        Me.grpOption5 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpOption5)
-        Me.lblLockDateTo = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblLockDateTo)
-        Me.grpOption4 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpOption4)
-        Me.lblLocked = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblLocked)
-        Me.grpOption3 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpOption3)
-        Me.lblCurrency = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblCurrency)
-        Me.grpOption2 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpOption2)
-        Me.lblSellerPurchaser = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblSellerPurchaser)
-        Me.grpOption1 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grpOption1)
-        Me.rdoLong1 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoLong1)
-        Me.rdoShort1 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoShort1)
-        Me.cmsGrid = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmsGrid)
-        Me.btnReport = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnReport)
-        Me.lblRockDatabase = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblRockDatabase)
-        Me.lblTrsDatabase = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblTrsDatabase)
-        Me.pnlMain = New System.Windows.Forms.Panel()
-        Me.Controls.Add(Me.pnlMain)
-        Me.lblSmartDatabase = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblSmartDatabase)
-        Me.btnSaveAndExit = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnSaveAndExit)
-        Me.btnPrint = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnPrint)
-        Me.btnExit = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnExit)
-        Me.btnPrint2 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnPrint2)
-        Me.tabMain = New System.Windows.Forms.TabControl()
-        Me.Controls.Add(Me.tabMain)
-        Me.mnuRemoveCustomer = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.mnuRemoveCustomer)
-        Me.dtpDate1 = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtpDate1)
-        Me.lblMandatory1 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory1)
-        Me.cmbHidden = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmbHidden)
-        Me.dtpDate2 = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtpDate2)
-        Me.lblMandatory2 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory2)
-        Me.lblMandatory3 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory3)
-        Me.lblMandatory4 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory4)
-        Me.lblMandatory5 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory5)
-        Me.lblSharePrice = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblSharePrice)
-        Me.lblMandatory6 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory6)
-        Me.lblMandatory7 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory7)
-        Me.lblUnrealisedGainLoss = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblUnrealisedGainLoss)
-        Me.lblMandatory8 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory8)
-        Me.lblMandatory9 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory9)
-        Me.lblMarketExchange = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMarketExchange)
-        Me.txtAmount = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtAmount)
-        Me.lblLastTransactedPrice = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblLastTransactedPrice)
-        Me.lblMandatory10 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory10)
-        Me.txtUnitHoldings = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtUnitHoldings)
-        Me.lblMandatory11 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory11)
-        Me.lblUnitHoldings = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblUnitHoldings)
-        Me.lblLongShortPosition = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblLongShortPosition)
-        Me.lblMandatory12 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory12)
-        Me.lblUnitsExpired = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblUnitsExpired)
-        Me.txtUnitsExpired = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtUnitsExpired)
-        Me.lblCustomerMargins = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblCustomerMargins)
-        Me.lblAmountSettled = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblAmountSettled)
-        Me.lblUnitsInvolved = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblUnitsInvolved)
-        Me.lblMandatory13 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMandatory13)
-        Me.txtHidden = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtHidden)
-        Me.lblAccountNo = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblAccountNo)
-        Me.rdoLong5 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoLong5)
-        Me.rdoShort5 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoShort5)
-        Me.rdoLong4 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoLong4)
-        Me.rdoShort4 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoShort4)
-        Me.rdoLong3 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoLong3)
-        Me.rdoShort3 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoShort3)
-        Me.rdoLong2 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoLong2)
-        Me.rdoShort2 = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdoShort2)
-        Me.colSelect = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.colSelect)
-        Me.colAccNum = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.colAccNum)
-        Me.CalendarColumn1 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.CalendarColumn1)
-        Me.CalendarColumn2 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.CalendarColumn2)
-        Me.colDesignatedFIs = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.colDesignatedFIs)
-        Me.colHoldingType = New WebControl.WebCombo()
-        Me.Controls.Add(Me.colHoldingType)
-        Me.colClientDetails = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.colClientDetails)
-        Me.colClientReferenceNo = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.colClientReferenceNo)
-        Me.colTransactionStatus = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.colTransactionStatus)
+        Me.rdobx6ba = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdobx6ba)
+        Me.dgvAuditorDetails = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgvAuditorDetails)
+        Me.CMB50 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CMB50)
+        Me.chk_trimestrul = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_trimestrul)
+        Me.chk_valoareDec = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_valoareDec)
+        Me.chk_UnitateBit = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_UnitateBit)
+        Me.chk_Unitate = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_Unitate)
+        Me.chk_Asociatia = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_Asociatia)
+        Me.rbt_DaTrim = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbt_DaTrim)
+        Me.rbt_DaInt = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbt_DaInt)
+        Me.rbt_NuInt = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbt_NuInt)
+        Me.adt1_txtCNPAdmin = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.adt1_txtCNPAdmin)
+        Me.txt_nr_tel = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_nr_tel)
+        Me.rtxt_txt1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rtxt_txt1)
+        Me.chk_ProcTVa = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_ProcTVa)
+        Me.rtxt_TxtBdA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rtxt_TxtBdA)
+        Me.cbo_aie = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.cbo_aie)
+        Me.cboaieA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cboaieA)
+        Me.TextBox32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox32)
+        Me.CheckBox70 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox70)
+        Me.CheckBox36 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox36)
+        Me.CheckBox18 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox18)
+        Me.CheckBox71 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox71)
+        Me.DateTimePicker2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker2)
+        Me.CheckBox20 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox20)
+        Me.CheckBox86 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox86)
+        Me.TextBox22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox22)
+        Me.DateTimePicker3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker3)
+        Me.TextBox20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox20)
+        Me.TextBox21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox21)
+        Me.DateTimePicker7 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker7)
+        Me.Cboauditortype = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cboauditortype)
+        Me.CmbIns_sub_Comp_particular = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CmbIns_sub_Comp_particular)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1563,7 +1417,7 @@ Partial Class FormADT_1
     Friend WithEvents txtUnitsInvolved As WebControl.WebTextBox
     Friend WithEvents dgvCustomers As GenericDataGridView.GenericDataGridView
     Friend WithEvents CheckBox37 As System.Windows.Forms.CheckBox
-    Friend WithEvents tabTransactionView As WebControl.WebCheckBox
+    Friend WithEvents tabTransactionView As System.Windows.Forms.TabPage
     Friend WithEvents dtpLockDateFrom As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpLockDateTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents grpTransaction As System.Windows.Forms.GroupBox
@@ -1577,20 +1431,20 @@ Partial Class FormADT_1
     Friend WithEvents grpOption2 As System.Windows.Forms.GroupBox
     Friend WithEvents lblSellerPurchaser As System.Windows.Forms.Label
     Friend WithEvents grpOption1 As System.Windows.Forms.GroupBox
-    Friend WithEvents rdoLong1 As WebControl.WebRadioButton
-    Friend WithEvents rdoShort1 As WebControl.WebRadioButton
-    Friend WithEvents cmsGrid As WebControl.WebCombo
+    Friend WithEvents rdoLong1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoShort1 As System.Windows.Forms.RadioButton
+    Friend WithEvents cmsGrid As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents btnReport As System.Windows.Forms.Button
     Friend WithEvents lblRockDatabase As System.Windows.Forms.Label
     Friend WithEvents lblTrsDatabase As System.Windows.Forms.Label
-    Friend WithEvents pnlMain As System.Windows.Forms.Panel
+    Friend WithEvents pnlMain As UIComponents.GradientPanel
     Friend WithEvents lblSmartDatabase As System.Windows.Forms.Label
     Friend WithEvents btnSaveAndExit As System.Windows.Forms.Button
     Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents btnPrint2 As System.Windows.Forms.Button
     Friend WithEvents tabMain As System.Windows.Forms.TabControl
-    Friend WithEvents mnuRemoveCustomer As WebControl.WebCheckBox
+    Friend WithEvents mnuRemoveCustomer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dtpDate1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblMandatory1 As System.Windows.Forms.Label
     Friend WithEvents cmbHidden As WebControl.WebCombo
@@ -1622,21 +1476,54 @@ Partial Class FormADT_1
     Friend WithEvents lblMandatory13 As System.Windows.Forms.Label
     Friend WithEvents txtHidden As WebControl.WebTextBox
     Friend WithEvents lblAccountNo As System.Windows.Forms.Label
-    Friend WithEvents rdoLong5 As WebControl.WebRadioButton
-    Friend WithEvents rdoShort5 As WebControl.WebRadioButton
-    Friend WithEvents rdoLong4 As WebControl.WebRadioButton
-    Friend WithEvents rdoShort4 As WebControl.WebRadioButton
-    Friend WithEvents rdoLong3 As WebControl.WebRadioButton
-    Friend WithEvents rdoShort3 As WebControl.WebRadioButton
-    Friend WithEvents rdoLong2 As WebControl.WebRadioButton
-    Friend WithEvents rdoShort2 As WebControl.WebRadioButton
-    Friend WithEvents colSelect As GenericDataGridView.GenericDataGridView
-    Friend WithEvents colAccNum As GenericDataGridView.GenericDataGridView
-    Friend WithEvents CalendarColumn1 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents CalendarColumn2 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents colDesignatedFIs As GenericDataGridView.GenericDataGridView
-    Friend WithEvents colHoldingType As WebControl.WebCombo
-    Friend WithEvents colClientDetails As WebControl.WebTextBox
-    Friend WithEvents colClientReferenceNo As WebControl.WebTextBox
-    Friend WithEvents colTransactionStatus As WebControl.WebTextBox
+    Friend WithEvents rdoLong5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoShort5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoLong4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoShort4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoLong3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoShort3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoLong2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoShort2 As System.Windows.Forms.RadioButton
+    Friend WithEvents colSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colAccNum As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CalendarColumn1 As WebControlCS.GroupDataGridView.CalendarColumn
+    Friend WithEvents CalendarColumn2 As WebControlCS.GroupDataGridView.CalendarColumn
+    Friend WithEvents colDesignatedFIs As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colHoldingType As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents colClientDetails As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents colClientReferenceNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colTransactionStatus As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents rdobx6ba As WebControl.WebCheckBox
+    Friend WithEvents dgvAuditorDetails As GenericDataGridView.GenericDataGridView
+    Friend WithEvents CMB50 As WebControl.WebCombo
+    Friend WithEvents chk_trimestrul As WebControl.WebCheckBox
+    Friend WithEvents chk_valoareDec As WebControl.WebCheckBox
+    Friend WithEvents chk_UnitateBit As WebControl.WebCheckBox
+    Friend WithEvents chk_Unitate As WebControl.WebCheckBox
+    Friend WithEvents chk_Asociatia As WebControl.WebCheckBox
+    Friend WithEvents rbt_DaTrim As WebControl.WebCheckBox
+    Friend WithEvents rbt_DaInt As WebControl.WebCheckBox
+    Friend WithEvents rbt_NuInt As WebControl.WebCheckBox
+    Friend WithEvents adt1_txtCNPAdmin As System.Windows.Forms.Button
+    Friend WithEvents txt_nr_tel As WebControl.WebTextBox
+    Friend WithEvents rtxt_txt1 As WebControl.WebTextBox
+    Friend WithEvents chk_ProcTVa As WebControl.WebCheckBox
+    Friend WithEvents rtxt_TxtBdA As WebControl.WebTextBox
+    Friend WithEvents cbo_aie As WebControl.WebCheckBox
+    Friend WithEvents cboaieA As WebControl.WebTextBox
+    Friend WithEvents TextBox32 As WebControl.WebTextBox
+    Friend WithEvents CheckBox70 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox36 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox18 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox71 As System.Windows.Forms.CheckBox
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBox20 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox86 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox22 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox20 As WebControl.WebTextBox
+    Friend WithEvents TextBox21 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Cboauditortype As WebControl.WebCombo
+    Friend WithEvents CmbIns_sub_Comp_particular As WebControl.WebTextBox
 End Class

@@ -1563,7 +1563,6 @@ Partial Class FormINC29Capitalstruct
         ' The form is resumed last, after all three group boxes have laid out their children. The
         ' form then arranges its direct children and applies auto-scaling with every group box
         ' already settled.
-        Me.bgwnum1 = New System.ComponentModel.BackgroundWorker()
         Me.ButtonSimpan = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.ButtonSimpan)
         Me.txtBanyaknyaSahamBermodal = New WebControl.WebTextBox()
@@ -1814,98 +1813,20 @@ Partial Class FormINC29Capitalstruct
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.Label60 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label60)
-        Me.WebTextBox15 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox15)
-        Me.GroupBox2 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GroupBox2)
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label3)
-        Me.Label12 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label12)
-        Me.Label24 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label24)
-        Me.Label5 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label5)
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label6)
-        Me.WebTextBox14 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox14)
-        Me.WebTextBox4 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox4)
-        Me.lblmode2 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.lblmode2)
-        Me.Label23 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label23)
-        Me.Label35 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label35)
-        Me.GroupBox4 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GroupBox4)
-        Me.Label34 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label34)
-        Me.Label32 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label32)
-        Me.Label31 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label31)
-        Me.Label30 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label30)
-        Me.Label29 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label29)
-        Me.Label28 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label28)
-        Me.WebTextBox25 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox25)
-        Me.WebTextBox24 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox24)
-        Me.WebTextBox9 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox9)
-        Me.Label27 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label27)
-        Me.Label26 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label26)
-        Me.lblmode1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.lblmode1)
-        Me.WebTextBox10 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox10)
-        Me.WebTextBox11 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox11)
-        Me.Label25 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label25)
-        Me.btnverify1 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.btnverify1)
-        Me.btncancel1 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.btncancel1)
-        Me.Label36 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label36)
-        Me.Label20 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label20)
-        Me.GroupBox3 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GroupBox3)
-        Me.Label21 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label21)
-        Me.Label10 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label10)
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label9)
-        Me.Label8 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label8)
-        Me.Label7 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label7)
-        Me.WebTextBox13 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox13)
-        Me.WebTextBox16 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox16)
-        Me.Label22 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label22)
-        Me.WebTextBox20 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox20)
-        Me.WebTextBox19 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox19)
-        Me.WebTextBox18 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox18)
-        Me.Label13 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label13)
-        Me.WebTextBox17 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.WebTextBox17)
+        Me.TextCapitalSdm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextCapitalSdm)
+        Me.TextTotalPenyertaan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextTotalPenyertaan)
+        Me.TextShahamdiperdagangkan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextShahamdiperdagangkan)
+        Me.TextSahamtidakditerbitkan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextSahamtidakditerbitkan)
+        Me.TextModaldisetorpenuhiBentukaset = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextModaldisetorpenuhiBentukaset)
+        Me.TextBentukAsetnya = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBentukAsetnya)
+        Me.GroupBox1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GroupBox1)
         Me.ResumeLayout(False)
         ' This final PerformLayout runs the form's single layout pass with every control parented,
         ' sized and ordered. It ends the suspension opened before the first Controls.Add.
@@ -1928,7 +1849,7 @@ Partial Class FormINC29Capitalstruct
     Friend WithEvents TextModalDisetordarideposito As WebControl.WebTextBox
     Friend WithEvents TextModalDisetordaritabungan As WebControl.WebTextBox
     Friend WithEvents WebTextBox15 As WebControl.WebTextBox
-    Friend WithEvents GroupBox2 As WebControl.WebTextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label
@@ -1936,10 +1857,10 @@ Partial Class FormINC29Capitalstruct
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents WebTextBox14 As WebControl.WebTextBox
     Friend WithEvents WebTextBox4 As WebControl.WebTextBox
-    Friend WithEvents lblmode2 As WebControl.WebTextBox
+    Friend WithEvents lblmode2 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents Label35 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox4 As WebControl.WebTextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Label34 As System.Windows.Forms.Label
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
@@ -1951,15 +1872,15 @@ Partial Class FormINC29Capitalstruct
     Friend WithEvents WebTextBox9 As WebControl.WebTextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents lblmode1 As WebControl.WebTextBox
+    Friend WithEvents lblmode1 As System.Windows.Forms.Label
     Friend WithEvents WebTextBox10 As WebControl.WebTextBox
     Friend WithEvents WebTextBox11 As WebControl.WebTextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents btnverify1 As WebControl.WebCheckBox
-    Friend WithEvents btncancel1 As WebControl.WebCheckBox
+    Friend WithEvents btnverify1 As System.Windows.Forms.Button
+    Friend WithEvents btncancel1 As System.Windows.Forms.Button
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents GroupBox3 As WebControl.WebTextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
@@ -1973,4 +1894,11 @@ Partial Class FormINC29Capitalstruct
     Friend WithEvents WebTextBox18 As WebControl.WebTextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents WebTextBox17 As WebControl.WebTextBox
+    Friend WithEvents TextCapitalSdm As WebControl.WebTextBox
+    Friend WithEvents TextTotalPenyertaan As WebControl.WebTextBox
+    Friend WithEvents TextShahamdiperdagangkan As WebControl.WebTextBox
+    Friend WithEvents TextSahamtidakditerbitkan As WebControl.WebTextBox
+    Friend WithEvents TextModaldisetorpenuhiBentukaset As WebControl.WebTextBox
+    Friend WithEvents TextBentukAsetnya As WebControl.WebTextBox
+    Friend WithEvents GroupBox1 As WebControl.WebTextBox
 End Class

@@ -606,9 +606,165 @@ Partial Class FormINC29Nomnation
         Me.Controls.Add(Me.cmb_VitrciudtT)
         Me.cmb_Year = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmb_Year)
+        Me.CmbAO03NAMEOFPARTY = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbAO03NAMEOFPARTY)
+        Me.TxtAO03FIRSTALETTER = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO03FIRSTALETTER)
+        Me.TxtAO03BFRSTALETTERDATE = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO03BFRSTALETTERDATE)
+        Me.TxtAO02AUTHORISATION = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02AUTHORISATION)
+        Me.txtAO02DATE = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAO02DATE)
+        Me.CboAO02LOGO = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CboAO02LOGO)
+        Me.RadioButton14 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton14)
+        Me.RadioButton15 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton15)
+        Me.RadioButton16 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton16)
+        Me.RadioButton17 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RadioButton17)
+        Me.CmbAO03POSTNOMINATION = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbAO03POSTNOMINATION)
+        Me.TxtAO02SECIONOFAUDITOR = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02SECIONOFAUDITOR)
+        Me.TxtAO03AUDITORAPPOINTING = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO03AUDITORAPPOINTING)
+        Me.TxtAO02ALTERATIONLETTER = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02ALTERATIONLETTER)
+        Me.TxtAO02CODEOFETHICS = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02CODEOFETHICS)
+        Me.CmBAO06FIRSTLETTER = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CmBAO06FIRSTLETTER)
+        Me.TxtAO02FIRST = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02FIRST)
+        Me.TxtAO02FIRSTSTATUTOE = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02FIRSTSTATUTOE)
+        Me.TxtAO02FIFTIN5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02FIFTIN5)
+        Me.txtAO02FIFTIN4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAO02FIFTIN4)
+        Me.CmbAO04INCOTPORATION = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbAO04INCOTPORATION)
+        Me.CmbEngagementLetterAppoitmentAuditore = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbEngagementLetterAppoitmentAuditore)
+        Me.TxtAO02CODEOFMCS0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAO02CODEOFMCS0)
+        Me.txtJobDuties = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtJobDuties)
+        Me.txtNAME1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNAME1)
+        Me.txtNAME = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNAME)
+        Me.txtPosition = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPosition)
+        Me.txtTypeOfDirector1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTypeOfDirector1)
+        Me.txtBusinessPhoneNumberLine1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessPhoneNumberLine1)
+        Me.txtBusinessPhoneNumber = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessPhoneNumber)
+        Me.txtBusinessPhoneNumberAreaCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessPhoneNumberAreaCode)
+        Me.txtBusinessPhoneAreaCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessPhoneAreaCode)
+        Me.txtHomePhoneNumberLine1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtHomePhoneNumberLine1)
+        Me.txtHomePhoneNumber = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtHomePhoneNumber)
+        Me.txtHomePhoneNumberAreaCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtHomePhoneNumberAreaCode)
+        Me.txtHomePhoneAreaCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtHomePhoneAreaCode)
+        Me.txtFaxNumberLine1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFaxNumberLine1)
+        Me.txtFaxNumber = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFaxNumber)
+        Me.cboInfoOfProduct1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboInfoOfProduct1)
+        Me.cboInfoOfProduct = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboInfoOfProduct)
+        Me.txtQualifyDescription = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtQualifyDescription)
+        Me.txtQualification = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtQualification)
+        Me.txtBusinessExperienceindates = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessExperienceindates)
+        Me.txtBusinessExperience = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessExperience)
+        Me.lblQmark = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblQmark)
+        Me.txtBusinessExperienceYears = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBusinessExperienceYears)
+        Me.txtCFRefNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCFRefNo)
+        Me.cboQualificationsAchieved = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboQualificationsAchieved)
+        Me.txtDealingType1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDealingType1)
+        Me.lbTypeOfDirector1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lbTypeOfDirector1)
+        Me.cboNAME1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboNAME1)
+        Me.cboNAME2 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboNAME2)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cmb_tehsil As WebControl.WebCombo
     Friend WithEvents cmb_VitrciudtT As WebControl.WebCombo
     Friend WithEvents cmb_Year As WebControl.WebCombo
+    Friend WithEvents CmbAO03NAMEOFPARTY As WebControl.WebCombo
+    Friend WithEvents TxtAO03FIRSTALETTER As WebControl.WebTextBox
+    Friend WithEvents TxtAO03BFRSTALETTERDATE As WebControl.WebTextBox
+    Friend WithEvents TxtAO02AUTHORISATION As WebControl.WebTextBox
+    Friend WithEvents txtAO02DATE As WebControl.WebTextBox
+    Friend WithEvents CboAO02LOGO As WebControl.WebCombo
+    Friend WithEvents RadioButton14 As WebControl.WebCheckBox
+    Friend WithEvents RadioButton15 As WebControl.WebCheckBox
+    Friend WithEvents RadioButton16 As WebControl.WebCheckBox
+    Friend WithEvents RadioButton17 As WebControl.WebCheckBox
+    Friend WithEvents CmbAO03POSTNOMINATION As WebControl.WebCombo
+    Friend WithEvents TxtAO02SECIONOFAUDITOR As WebControl.WebTextBox
+    Friend WithEvents TxtAO03AUDITORAPPOINTING As WebControl.WebTextBox
+    Friend WithEvents TxtAO02ALTERATIONLETTER As WebControl.WebTextBox
+    Friend WithEvents TxtAO02CODEOFETHICS As WebControl.WebTextBox
+    Friend WithEvents CmBAO06FIRSTLETTER As WebControl.WebTextBox
+    Friend WithEvents TxtAO02FIRST As WebControl.WebTextBox
+    Friend WithEvents TxtAO02FIRSTSTATUTOE As WebControl.WebTextBox
+    Friend WithEvents TxtAO02FIFTIN5 As WebControl.WebTextBox
+    Friend WithEvents txtAO02FIFTIN4 As WebControl.WebTextBox
+    Friend WithEvents CmbAO04INCOTPORATION As WebControl.WebCombo
+    Friend WithEvents CmbEngagementLetterAppoitmentAuditore As WebControl.WebCombo
+    Friend WithEvents TxtAO02CODEOFMCS0 As WebControl.WebTextBox
+    Friend WithEvents txtJobDuties As WebControl.WebTextBox
+    Friend WithEvents txtNAME1 As WebControl.WebTextBox
+    Friend WithEvents txtNAME As WebControl.WebTextBox
+    Friend WithEvents txtPosition As WebControl.WebTextBox
+    Friend WithEvents txtTypeOfDirector1 As WebControl.WebTextBox
+    Friend WithEvents txtBusinessPhoneNumberLine1 As WebControl.WebTextBox
+    Friend WithEvents txtBusinessPhoneNumber As WebControl.WebTextBox
+    Friend WithEvents txtBusinessPhoneNumberAreaCode As WebControl.WebTextBox
+    Friend WithEvents txtBusinessPhoneAreaCode As WebControl.WebTextBox
+    Friend WithEvents txtHomePhoneNumberLine1 As WebControl.WebTextBox
+    Friend WithEvents txtHomePhoneNumber As WebControl.WebTextBox
+    Friend WithEvents txtHomePhoneNumberAreaCode As WebControl.WebTextBox
+    Friend WithEvents txtHomePhoneAreaCode As WebControl.WebTextBox
+    Friend WithEvents txtFaxNumberLine1 As WebControl.WebTextBox
+    Friend WithEvents txtFaxNumber As WebControl.WebTextBox
+    Friend WithEvents cboInfoOfProduct1 As WebControl.WebCombo
+    Friend WithEvents cboInfoOfProduct As WebControl.WebCombo
+    Friend WithEvents txtQualifyDescription As WebControl.WebTextBox
+    Friend WithEvents txtQualification As WebControl.WebTextBox
+    Friend WithEvents txtBusinessExperienceindates As WebControl.WebTextBox
+    Friend WithEvents txtBusinessExperience As WebControl.WebTextBox
+    Friend WithEvents lblQmark As System.Windows.Forms.Label
+    Friend WithEvents txtBusinessExperienceYears As WebControl.WebTextBox
+    Friend WithEvents txtCFRefNo As WebControl.WebTextBox
+    Friend WithEvents cboQualificationsAchieved As WebControl.WebCombo
+    Friend WithEvents txtDealingType1 As WebControl.WebTextBox
+    Friend WithEvents lbTypeOfDirector1 As WebControl.WebTextBox
+    Friend WithEvents cboNAME1 As WebControl.WebCombo
+    Friend WithEvents cboNAME2 As WebControl.WebCombo
 End Class

@@ -637,6 +637,9 @@ Partial Class FormNoINC
         Me.Controls.Add(Me.cboCalSheet0)
         Me.Btn_ClickHL = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Btn_ClickHL)
+        Me.cboSubwork = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboSubwork)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents cboSubwork As WebControl.WebCombo
 End Class

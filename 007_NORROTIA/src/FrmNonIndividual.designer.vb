@@ -707,6 +707,240 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.cmbAuthState)
         Me.lvi = New System.Windows.Forms.ListViewItem()
         Me.Controls.Add(Me.lvi)
+        Me.cmbNomineeFunding = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbNomineeFunding)
+        Me.txtCIN = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtCIN)
+        Me.TxtBodyCorporateName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtBodyCorporateName)
+        Me.TxtFnameNonINC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtFnameNonINC)
+        Me.TxtMnameNonInc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtMnameNonInc)
+        Me.TxtLnameNonINC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtLnameNonINC)
+        Me.txtF1fniNon = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1fniNon)
+        Me.txtM1MniNon = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtM1MniNon)
+        Me.txtS1SNniNon = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS1SNniNon)
+        Me.cmbGenderNonINC = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbGenderNonINC)
+        Me.txtPlaceOfBirth = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPlaceOfBirth)
+        Me.cmbNomineeInsDOB = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.cmbNomineeInsDOB)
+        Me.txtPanNumberNonInc = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPanNumberNonInc)
+        Me.TxtEquitynomshareNonINC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtEquitynomshareNonINC)
+        Me.TxtEquityAmtNom = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtEquityAmtNom)
+        Me.TxtPrefenancesNon = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPrefenancesNon)
+        Me.TxtPrefnceAmtNon = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPrefnceAmtNon)
+        Me.txtRegoffadd1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegoffadd1)
+        Me.txtRegOffadd2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegOffadd2)
+        Me.txtPhoneCode = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPhoneCode)
+        Me.txtPhoneNonINC = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPhoneNonINC)
+        Me.txtFaxNonInd = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFaxNonInd)
+        Me.TxtPincde = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPincde)
+        Me.txtEmailNonInd = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtEmailNonInd)
+        Me.txtAuthrdPrsnNonINC1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthrdPrsnNonINC1)
+        Me.txtAuthrdPrsnNonINC2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthrdPrsnNonINC2)
+        Me.TxtAuthptrsnCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAuthptrsnCode)
+        Me.txtPhoneauthPerson = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPhoneauthPerson)
+        Me.txtAuthrizedCity = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthrizedCity)
+        Me.TxtAuthrdPrsnFax = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAuthrdPrsnFax)
+        Me.TxtAuthrdEmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAuthrdEmail)
+        Me.TxtMobileNon = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtMobileNon)
+        Me.TxtauthrdPin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtauthrdPin)
+        Me.txtRegisteEmail = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegisteEmail)
+        Me.txtAuthPrsnLine1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnLine1)
+        Me.txtAuthPrsnLine2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnLine2)
+        Me.txtPhonecod = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPhonecod)
+        Me.txtAuthPrsnPhone = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnPhone)
+        Me.TxtAuthPrsnCity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAuthPrsnCity)
+        Me.txtAuthPrsnFax = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnFax)
+        Me.txtAuthPrsnEmail = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnEmail)
+        Me.txtAuthPrsnMobile = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtAuthPrsnMobile)
+        Me.txtnoindPin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnoindPin)
+        Me.CmbReason = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbReason)
+        Me.CmbCategory = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbCategory)
+        Me.txtCompany_CIN = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtCompany_CIN)
+        Me.txtBodyCorporate = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtBodyCorporate)
+        Me.txtFirstName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFirstName)
+        Me.txtMiddleName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtMiddleName)
+        Me.txtSurName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtSurName)
+        Me.txtFFirstName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFFirstName)
+        Me.txtFMiddleName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFMiddleName)
+        Me.txtFSur = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFSur)
+        Me.CmbGender = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbGender)
+        Me.DtpDoB = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDoB)
+        Me.CmbNationality = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbNationality)
+        Me.txtPlacebirth = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPlacebirth)
+        Me.CmbOccupationtype = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbOccupationtype)
+        Me.txtOccupationArea = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtOccupationArea)
+        Me.CmbQualicfation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbQualicfation)
+        Me.txtPan = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPan)
+        Me.txtFlag2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtFlag2)
+        Me.txtEquitySubShare = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtEquitySubShare)
+        Me.txtEquityAmtShare = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtEquityAmtShare)
+        Me.txtPrefanceNumShare = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPrefanceNumShare)
+        Me.txtPrefanceAmtShare = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPrefanceAmtShare)
+        Me.txtRegistAddLine1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegistAddLine1)
+        Me.txtRegistAddLine2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegistAddLine2)
+        Me.cmbRegisterCity = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbRegisterCity)
+        Me.txtIndiPhoneRegister = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtIndiPhoneRegister)
+        Me.txtRegisterPhone = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegisterPhone)
+        Me.CmbRegisterCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbRegisterCountry)
+        Me.txtRegisterFax = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtRegisterFax)
+        Me.txtNonRegisterPin = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtNonRegisterPin)
+        Me.txtPSC_Add1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Add1)
+        Me.txtPSC_Add2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Add2)
+        Me.txtPSC_PosCity = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_PosCity)
+        Me.txtPSC_Pin = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Pin)
+        Me.txtPSC_State = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_State)
+        Me.txtPSC_Tel = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Tel)
+        Me.txtPSC_ptIdenNo = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_ptIdenNo)
+        Me.txtPSC_PtAuth = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_PtAuth)
+        Me.txtPSC_Fax = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Fax)
+        Me.txtPSC_Mobile = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Mobile)
+        Me.txtPSC_Email = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Email)
+        Me.cmbPsc_Desintigs = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbPsc_Desintigs)
+        Me.ckPSC_IsIniTally = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ckPSC_IsIniTally)
+        Me.CmbTrans_Desigs_S = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbTrans_Desigs_S)
+        Me.cmbTrans_DesigTo_Sub = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrans_DesigTo_Sub)
+        Me.cmbTrans_Desig_Three = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrans_Desig_Three)
+        Me.txtTrans_PAN_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_PAN_Three)
+        Me.cmbTrans_Title_Three = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrans_Title_Three)
+        Me.txtTrans_DIN_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_DIN_Three)
+        Me.txtTrans_LastName_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_LastName_Three)
+        Me.txtTrans_Gname_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Gname_Three)
+        Me.txtTrans_Mname_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Mname_Three)
+        Me.txtTrans_Add1sub_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Add1sub_Three)
+        Me.txtTrans_Add2Sub_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Add2Sub_Three)
+        Me.txtTrans_Pin_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Pin_Three)
+        Me.txtTrans_TelOrFax_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_TelOrFax_Three)
+        Me.txtTrans_Mobile_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Mobile_Three)
+        Me.txtTrans_Email_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_Email_Three)
+        Me.txtTrans_City_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_City_Three)
+        Me.cmbTrans_Country_Three = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrans_Country_Three)
+        Me.txtTrans_State_Three = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtTrans_State_Three)
+        Me.btnAddSubscriber = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnAddSubscriber)
+        Me.txtPSC_CosId = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_CosId)
+        Me.txtPSC_CoLei = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_CoLei)
+        Me.ClsEnvirnomentVariables = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ClsEnvirnomentVariables)
+        Me.txtPSC_CoCIN = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_CoCIN)
+        Me.txtPSC_CoName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_CoName)
+        Me.cmbPSC_State = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbPSC_State)
+        Me.Combo_PSC_PoModVot = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Combo_PSC_PoModVot)
+        Me.txtPSC_LastName = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_LastName)
+        Me.txtPSC_Gname = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Gname)
+        Me.txtPSC_Mname = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtPSC_Mname)
+        Me.cmbPSC_Title = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbPSC_Title)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cmbQualification As WebControl.WebCombo
@@ -715,4 +949,121 @@ Partial Class FrmNonIndividual
     Friend WithEvents cmbAuthcountry As WebControl.WebCombo
     Friend WithEvents cmbAuthState As WebControl.WebCombo
     Friend WithEvents lvi As System.Windows.Forms.ListViewItem
+    Friend WithEvents cmbNomineeFunding As WebControl.WebCombo
+    Friend WithEvents txtCIN As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBodyCorporateName As WebControl.WebTextBox
+    Friend WithEvents TxtFnameNonINC As WebControl.WebTextBox
+    Friend WithEvents TxtMnameNonInc As WebControl.WebTextBox
+    Friend WithEvents TxtLnameNonINC As WebControl.WebTextBox
+    Friend WithEvents txtF1fniNon As System.Windows.Forms.TextBox
+    Friend WithEvents txtM1MniNon As System.Windows.Forms.TextBox
+    Friend WithEvents txtS1SNniNon As System.Windows.Forms.TextBox
+    Friend WithEvents cmbGenderNonINC As WebControl.WebCombo
+    Friend WithEvents txtPlaceOfBirth As System.Windows.Forms.TextBox
+    Friend WithEvents cmbNomineeInsDOB As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtPanNumberNonInc As System.Windows.Forms.TextBox
+    Friend WithEvents TxtEquitynomshareNonINC As WebControl.WebTextBox
+    Friend WithEvents TxtEquityAmtNom As WebControl.WebTextBox
+    Friend WithEvents TxtPrefenancesNon As WebControl.WebTextBox
+    Friend WithEvents TxtPrefnceAmtNon As WebControl.WebTextBox
+    Friend WithEvents txtRegoffadd1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegOffadd2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhoneCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhoneNonINC As System.Windows.Forms.TextBox
+    Friend WithEvents txtFaxNonInd As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPincde As WebControl.WebTextBox
+    Friend WithEvents txtEmailNonInd As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthrdPrsnNonINC1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthrdPrsnNonINC2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAuthptrsnCode As WebControl.WebTextBox
+    Friend WithEvents txtPhoneauthPerson As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthrizedCity As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAuthrdPrsnFax As WebControl.WebTextBox
+    Friend WithEvents TxtAuthrdEmail As WebControl.WebTextBox
+    Friend WithEvents TxtMobileNon As WebControl.WebTextBox
+    Friend WithEvents TxtauthrdPin As WebControl.WebTextBox
+    Friend WithEvents txtRegisteEmail As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthPrsnLine1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthPrsnLine2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhonecod As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthPrsnPhone As System.Windows.Forms.TextBox
+    Friend WithEvents TxtAuthPrsnCity As WebControl.WebTextBox
+    Friend WithEvents txtAuthPrsnFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthPrsnEmail As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthPrsnMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtnoindPin As WebControl.WebTextBox
+    Friend WithEvents CmbReason As WebControl.WebCombo
+    Friend WithEvents CmbCategory As WebControl.WebCombo
+    Friend WithEvents txtCompany_CIN As System.Windows.Forms.TextBox
+    Friend WithEvents txtBodyCorporate As System.Windows.Forms.TextBox
+    Friend WithEvents txtFirstName As System.Windows.Forms.TextBox
+    Friend WithEvents txtMiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtSurName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFFirstName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFMiddleName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFSur As System.Windows.Forms.TextBox
+    Friend WithEvents CmbGender As WebControl.WebCombo
+    Friend WithEvents DtpDoB As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CmbNationality As WebControl.WebCombo
+    Friend WithEvents txtPlacebirth As System.Windows.Forms.TextBox
+    Friend WithEvents CmbOccupationtype As WebControl.WebCombo
+    Friend WithEvents txtOccupationArea As System.Windows.Forms.TextBox
+    Friend WithEvents CmbQualicfation As WebControl.WebCombo
+    Friend WithEvents txtPan As System.Windows.Forms.TextBox
+    Friend WithEvents txtFlag2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEquitySubShare As System.Windows.Forms.TextBox
+    Friend WithEvents txtEquityAmtShare As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrefanceNumShare As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrefanceAmtShare As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegistAddLine1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegistAddLine2 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbRegisterCity As WebControl.WebCombo
+    Friend WithEvents txtIndiPhoneRegister As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegisterPhone As System.Windows.Forms.TextBox
+    Friend WithEvents CmbRegisterCountry As WebControl.WebCombo
+    Friend WithEvents txtRegisterFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtNonRegisterPin As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Add1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Add2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_PosCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Pin As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_State As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Tel As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_ptIdenNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_PtAuth As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Fax As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Mobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Email As System.Windows.Forms.TextBox
+    Friend WithEvents cmbPsc_Desintigs As WebControl.WebCombo
+    Friend WithEvents ckPSC_IsIniTally As WebControl.WebCheckBox
+    Friend WithEvents CmbTrans_Desigs_S As WebControl.WebCombo
+    Friend WithEvents cmbTrans_DesigTo_Sub As WebControl.WebCombo
+    Friend WithEvents cmbTrans_Desig_Three As WebControl.WebCombo
+    Friend WithEvents txtTrans_PAN_Three As System.Windows.Forms.TextBox
+    Friend WithEvents cmbTrans_Title_Three As WebControl.WebCombo
+    Friend WithEvents txtTrans_DIN_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_LastName_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Gname_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Mname_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Add1sub_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Add2Sub_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Pin_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_TelOrFax_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Mobile_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_Email_Three As System.Windows.Forms.TextBox
+    Friend WithEvents txtTrans_City_Three As System.Windows.Forms.TextBox
+    Friend WithEvents cmbTrans_Country_Three As WebControl.WebCombo
+    Friend WithEvents txtTrans_State_Three As System.Windows.Forms.TextBox
+    Friend WithEvents btnAddSubscriber As System.Windows.Forms.Button
+    Friend WithEvents txtPSC_CosId As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_CoLei As System.Windows.Forms.TextBox
+    Friend WithEvents ClsEnvirnomentVariables As WebControl.WebTextBox
+    Friend WithEvents txtPSC_CoCIN As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_CoName As System.Windows.Forms.TextBox
+    Friend WithEvents cmbPSC_State As WebControl.WebCombo
+    Friend WithEvents Combo_PSC_PoModVot As WebControl.WebCombo
+    Friend WithEvents txtPSC_LastName As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Gname As System.Windows.Forms.TextBox
+    Friend WithEvents txtPSC_Mname As System.Windows.Forms.TextBox
+    Friend WithEvents cmbPSC_Title As WebControl.WebCombo
 End Class

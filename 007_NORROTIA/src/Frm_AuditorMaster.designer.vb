@@ -1677,151 +1677,66 @@ Partial Class Frm_AuditorMaster
         Me.Controls.Add(Me.Label36)
         Me.WebCombo3 = New WebControl.WebCombo()
         Me.Controls.Add(Me.WebCombo3)
-        Me.Grp_Contact = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.Grp_Contact)
-        Me.wtb_Contact = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Contact)
-        Me.Grp_Tele = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.Grp_Tele)
-        Me.Wtb_Tele_Country = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Wtb_Tele_Country)
-        Me.cms_Search = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cms_Search)
-        Me.Label57 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label57)
-        Me.Label59 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label59)
-        Me.Label44 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label44)
-        Me.gpn_Search = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.gpn_Search)
-        Me.Label99 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label99)
-        Me.Label43 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label43)
-        Me.btn_Search = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_Search)
-        Me.Label46 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label46)
-        Me.btn_Import = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_Import)
-        Me.Label41 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label41)
-        Me.btn_AddAud = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_AddAud)
-        Me.Label42 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label42)
-        Me.grp_SearchList = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.grp_SearchList)
-        Me.FraCompanyInfo = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.FraCompanyInfo)
-        Me.Label45 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label45)
-        Me.Grp_Address = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.Grp_Address)
-        Me.Label60 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label60)
-        Me.Label58 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label58)
-        Me.Wtb_Tele_STD = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Wtb_Tele_STD)
-        Me.btn_Apply = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_Apply)
-        Me.Btn_Close = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.Btn_Close)
-        Me.Label61 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label61)
-        Me.Label62 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label62)
-        Me.Label63 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label63)
-        Me.wtb_Email_BCC = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Email_BCC)
-        Me.Label56 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label56)
-        Me.rdb_Yes = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdb_Yes)
-        Me.rdb_No = New WebControl.WebRadioButton()
-        Me.Controls.Add(Me.rdb_No)
-        Me.Label64 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label64)
-        Me.Label55 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label55)
-        Me.Label65 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label65)
-        Me.wtb_Fax_No = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Fax_No)
-        Me.wtb_Tele_No = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Tele_No)
-        Me.del_Search = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.del_Search)
-        Me.bgw_Search = New System.ComponentModel.BackgroundWorker()
-        Me.wtb_Search = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Search)
-        Me.lvw_Search = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.lvw_Search)
-        Me.btn_new = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_new)
-        Me.wcb_Branch = New WebControl.WebCombo()
-        Me.Controls.Add(Me.wcb_Branch)
-        Me.lbl_branch = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lbl_branch)
-        Me.Label53 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label53)
-        Me.Label52 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label52)
-        Me.Label51 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label51)
-        Me.Label50 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label50)
-        Me.wcb_Auditor_Designation = New WebControl.WebCombo()
-        Me.Controls.Add(Me.wcb_Auditor_Designation)
-        Me.Label104 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label104)
-        Me.wtb_Auditor_Int = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Auditor_Int)
-        Me.Label96 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label96)
-        Me.wcb_Auditor_Type = New WebControl.WebCombo()
-        Me.Controls.Add(Me.wcb_Auditor_Type)
-        Me.Label106 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label106)
-        Me.Label107 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label107)
-        Me.wtb_audManag_Email = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_audManag_Email)
-        Me.wtb_audResp_User_ID = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_audResp_User_ID)
-        Me.Label119 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label119)
-        Me.Wtb_AudPlace = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Wtb_AudPlace)
-        Me.Label75 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label75)
-        Me.wtb_auditor_name = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_auditor_name)
-        Me.Label76 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label76)
-        Me.wtb_Email = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Email)
-        Me.Label54 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label54)
-        Me.wtb_Country = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Country)
-        Me.wtb_Mobile_no = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_Mobile_no)
-        Me.Label49 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label49)
-        Me.Label47 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label47)
-        Me.wtb_City = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_City)
-        Me.wtb_address = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.wtb_address)
-        Me.Label39 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label39)
-        Me.Label48 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label48)
+        Me.txtauditc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtauditc)
+        Me.txtDisplayname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDisplayname)
+        Me.rdobtncategory2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdobtncategory2)
+        Me.txtflagc1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtflagc1)
+        Me.txtflagc2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtflagc2)
+        Me.txtmembership1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtmembership1)
+        Me.txtpan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpan)
+        Me.txtAddr1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddr1)
+        Me.txtAddr2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddr2)
+        Me.txtpin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpin)
+        Me.txtcity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcity)
+        Me.txtEmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtEmail)
+        Me.cbodistrict = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbodistrict)
+        Me.txtphone1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtphone1)
+        Me.cbostate = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbostate)
+        Me.btnsaveFrom = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.btnsaveFrom)
+        Me.TextBox2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox2)
+        Me.txtC1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtC1)
+        Me.txtC2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtC2)
+        Me.txtM = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtM)
+        Me.txtP1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtP1)
+        Me.txtL11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL11)
+        Me.txtL12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL12)
+        Me.txtL13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL13)
+        Me.txtL14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL14)
+        Me.txtL15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL15)
+        Me.cboL1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboL1)
+        Me.txtL16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtL16)
+        Me.cboS1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboS1)
+        Me.cmdSubmit = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmdSubmit)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1845,11 +1760,11 @@ Partial Class Frm_AuditorMaster
     Friend WithEvents wtb_Contact As WebControl.WebTextBox
     Friend WithEvents Grp_Tele As System.Windows.Forms.GroupBox
     Friend WithEvents Wtb_Tele_Country As WebControl.WebTextBox
-    Friend WithEvents cms_Search As WebControl.WebCombo
+    Friend WithEvents cms_Search As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents Label57 As System.Windows.Forms.Label
     Friend WithEvents Label59 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents gpn_Search As WebControl.WebTextBox
+    Friend WithEvents gpn_Search As UIComponents.GradientPanel
     Friend WithEvents Label99 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents btn_Search As System.Windows.Forms.Button
@@ -1859,7 +1774,7 @@ Partial Class Frm_AuditorMaster
     Friend WithEvents btn_AddAud As System.Windows.Forms.Button
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents grp_SearchList As System.Windows.Forms.GroupBox
-    Friend WithEvents FraCompanyInfo As WebControl.WebTextBox
+    Friend WithEvents FraCompanyInfo As System.Windows.Forms.GroupBox
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Grp_Address As System.Windows.Forms.GroupBox
     Friend WithEvents Label60 As System.Windows.Forms.Label
@@ -1872,14 +1787,14 @@ Partial Class Frm_AuditorMaster
     Friend WithEvents Label63 As System.Windows.Forms.Label
     Friend WithEvents wtb_Email_BCC As WebControl.WebTextBox
     Friend WithEvents Label56 As System.Windows.Forms.Label
-    Friend WithEvents rdb_Yes As WebControl.WebRadioButton
-    Friend WithEvents rdb_No As WebControl.WebRadioButton
+    Friend WithEvents rdb_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_No As System.Windows.Forms.RadioButton
     Friend WithEvents Label64 As System.Windows.Forms.Label
     Friend WithEvents Label55 As System.Windows.Forms.Label
     Friend WithEvents Label65 As System.Windows.Forms.Label
     Friend WithEvents wtb_Fax_No As WebControl.WebTextBox
     Friend WithEvents wtb_Tele_No As WebControl.WebTextBox
-    Friend WithEvents del_Search As WebControl.WebCheckBox
+    Friend WithEvents del_Search As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents bgw_Search As System.ComponentModel.BackgroundWorker
     Friend WithEvents wtb_Search As WebControl.WebTextBox
     Friend WithEvents lvw_Search As System.Windows.Forms.ListView
@@ -1914,4 +1829,34 @@ Partial Class Frm_AuditorMaster
     Friend WithEvents wtb_address As WebControl.WebTextBox
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents txtauditc As WebControl.WebTextBox
+    Friend WithEvents txtDisplayname As WebControl.WebTextBox
+    Friend WithEvents rdobtncategory2 As WebControl.WebCheckBox
+    Friend WithEvents txtflagc1 As WebControl.WebTextBox
+    Friend WithEvents txtflagc2 As WebControl.WebTextBox
+    Friend WithEvents txtmembership1 As WebControl.WebTextBox
+    Friend WithEvents txtpan As WebControl.WebTextBox
+    Friend WithEvents txtAddr1 As WebControl.WebTextBox
+    Friend WithEvents txtAddr2 As WebControl.WebTextBox
+    Friend WithEvents txtpin As WebControl.WebTextBox
+    Friend WithEvents txtcity As WebControl.WebTextBox
+    Friend WithEvents txtEmail As WebControl.WebTextBox
+    Friend WithEvents cbodistrict As WebControl.WebCombo
+    Friend WithEvents txtphone1 As WebControl.WebTextBox
+    Friend WithEvents cbostate As WebControl.WebCombo
+    Friend WithEvents btnsaveFrom As WebControl.WebTextBox
+    Friend WithEvents TextBox2 As WebControl.WebTextBox
+    Friend WithEvents txtC1 As WebControl.WebTextBox
+    Friend WithEvents txtC2 As WebControl.WebTextBox
+    Friend WithEvents txtM As WebControl.WebTextBox
+    Friend WithEvents txtP1 As WebControl.WebTextBox
+    Friend WithEvents txtL11 As WebControl.WebTextBox
+    Friend WithEvents txtL12 As WebControl.WebTextBox
+    Friend WithEvents txtL13 As WebControl.WebTextBox
+    Friend WithEvents txtL14 As WebControl.WebTextBox
+    Friend WithEvents txtL15 As WebControl.WebTextBox
+    Friend WithEvents cboL1 As WebControl.WebCombo
+    Friend WithEvents txtL16 As WebControl.WebTextBox
+    Friend WithEvents cboS1 As WebControl.WebCombo
+    Friend WithEvents cmdSubmit As System.Windows.Forms.Button
 End Class

@@ -102,6 +102,8 @@ Partial Class frm_Captcha
         Me.Text = "Insert Captcha"
         Me.TopMost = True
         CType(Me.PictureCaptcha, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pb_Dca_Browser = New System.Windows.Forms.WebBrowser()
+        Me.Controls.Add(Me.pb_Dca_Browser)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -112,4 +114,5 @@ Partial Class frm_Captcha
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents PictureCaptcha As System.Windows.Forms.PictureBox
+    Friend WithEvents pb_Dca_Browser As System.Windows.Forms.WebBrowser
 End Class

@@ -99,7 +99,7 @@ Partial Public Class Frm_CompanyMas
     ''' </summary>
     Private Sub Save_Data()
         Wex = BrasatiaException.BrasatiaException.getNewObject()
-        arObjCompanyMaster = New CompanyMaster
+        arObjCompanyMaster = New W23ACBLL.CompanyMaster
 
         arObjCompanyMaster.Data_CompanyList.DisplayName = NewCompanyControl1_DisplayName.Text
         arObjCompanyMaster.Data_CompanyList.CompanyName = NewCompanyControl1_companyname.Text

@@ -645,6 +645,326 @@ Partial Class Frm_CompanyMas
         Me.Controls.Add(Me.rdoAudit_bk)
         Me.tab_form = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tab_form)
+        Me.txtCINNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCINNo)
+        Me.txtComMailID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtComMailID)
+        Me.txtCompanyName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanyName)
+        Me.cmbROC = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbROC)
+        Me.txtAdd1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAdd1)
+        Me.txtadd2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtadd2)
+        Me.txtcity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcity)
+        Me.txtPinCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPinCode)
+        Me.Cmbstatename = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmbstatename)
+        Me.NewCompanyControl1_DisplayName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.NewCompanyControl1_DisplayName)
+        Me.NewCompanyControl1_companyname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.NewCompanyControl1_companyname)
+        Me.NewCompanyControl1_MainCategory = New WebControl.WebCombo()
+        Me.Controls.Add(Me.NewCompanyControl1_MainCategory)
+        Me.WebText_Username = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_Username)
+        Me.WebText_Password = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_Password)
+        Me.WebText_CIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_CIN)
+        Me.WebText_GLN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_GLN)
+        Me.WebCombo_CompType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_CompType)
+        Me.WebCombo_PurposeComp = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_PurposeComp)
+        Me.WebCombo_Statepurposofcomp = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_Statepurposofcomp)
+        Me.WebCombo_SubcatofComp = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_SubcatofComp)
+        Me.dtDt_DtOfIncorp = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtDt_DtOfIncorp)
+        Me.rd_Comps = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_Comps)
+        Me.rdCorp = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdCorp)
+        Me.rlisY = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rlisY)
+        Me.rd_listN = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_listN)
+        Me.WebText_nameinet = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_nameinet)
+        Me.WebCombo_CINCategory = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_CINCategory)
+        Me.WebText_DirName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_DirName1)
+        Me.WebText_DirNAme2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_DirNAme2)
+        Me.WebText_DirName3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_DirName3)
+        Me.WebCombo_EntityType = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebCombo_EntityType)
+        Me.RadioButton_nonsubs = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RadioButton_nonsubs)
+        Me.WebText_Subsidiary = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_Subsidiary)
+        Me.RadioButton_BOD = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RadioButton_BOD)
+        Me.RadioButton_CFS = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RadioButton_CFS)
+        Me.rd_Standalone = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_Standalone)
+        Me.WebText_TotSubs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_TotSubs)
+        Me.WebText_RegAdd1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_RegAdd1)
+        Me.WebText_RegAdd1_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_RegAdd1_2)
+        Me.webText_RegCity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.webText_RegCity)
+        Me.WebText_RegPin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_RegPin)
+        Me.WebText_RegEmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_RegEmail)
+        Me.WebCombo_RegDist = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebCombo_RegDist)
+        Me.WebText_RegPhn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_RegPhn)
+        Me.WebText_Regfax = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_Regfax)
+        Me.WebCombo_Reg_Country = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_Reg_Country)
+        Me.WebCombo_Reg_State = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_Reg_State)
+        Me.webText_corpAdd1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.webText_corpAdd1)
+        Me.WebText_corpAdd1_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_corpAdd1_2)
+        Me.WebText_Corp_City = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_Corp_City)
+        Me.WebCombo_corpDist = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebCombo_corpDist)
+        Me.WebText_corpPin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_corpPin)
+        Me.WebText_corpmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebText_corpmail)
+        Me.WebCombo_Corp_Country = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_Corp_Country)
+        Me.WebCombo_Corp_State = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebCombo_Corp_State)
+        Me.txt_verifiedby = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_verifiedby)
+        Me.Cmb_corp_tpr_addr_sta0 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_corp_tpr_addr_sta0)
+        Me.txt_regcity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_regcity)
+        Me.Cmb_Reg_Office_Issuing_Office = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_Reg_Office_Issuing_Office)
+        Me.Txt_ROAOnline = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_ROAOnline)
+        Me.txt_aadharnum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_aadharnum)
+        Me.txt_regpin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_regpin)
+        Me.txt_regemailid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_regemailid)
+        Me.cmb_regofstate = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_regofstate)
+        Me.Cmb_corp_tpr_addr_Dis = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_corp_tpr_addr_Dis)
+        Me.Txt_corp_tpr_add1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_corp_tpr_add1)
+        Me.Txt_corp_tpr_add2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_corp_tpr_add2)
+        Me.txt_corpcity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_corpcity)
+        Me.txt_corppin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_corppin)
+        Me.txt_corpemailid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_corpemailid)
+        Me.cmb_corpostate = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_corpostate)
+        Me.Cmb_corp_tpr_addr_Dis1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_corp_tpr_addr_Dis1)
+        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox4)
+        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox6)
+        Me.txt_CompanyNameD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CompanyNameD)
+        Me.txt_logname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_logname)
+        Me.txt_pass = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pass)
+        Me.cmb_Status = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Status)
+        Me.cmb_TypeOfcomp = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_TypeOfcomp)
+        Me.Cmb_corp_tpr_addr_sta = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_corp_tpr_addr_sta)
+        Me.cmb_companyname = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_companyname)
+        Me.rdb_verifiedyes = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdb_verifiedyes)
+        Me.Rdb_verifiedno = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.Rdb_verifiedno)
+        Me.chkdtCinIncorporationDate = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkdtCinIncorporationDate)
+        Me.dtCinIncorporationDate = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.dtCinIncorporationDate)
+        Me.txtbus = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtbus)
+        Me.txtPri_act = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPri_act)
+        Me.cboTypeEntity = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboTypeEntity)
+        Me.chktry_cur_bookss = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chktry_cur_bookss)
+        Me.chk_loan_fin = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_loan_fin)
+        Me.txt_loan_fin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_loan_fin)
+        Me.RdoAsperoffice = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RdoAsperoffice)
+        Me.rdoAsperdeclaration = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAsperdeclaration)
+        Me.rdoAsperDateLLP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAsperDateLLP)
+        Me.TxtAsperDateLLP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAsperDateLLP)
+        Me.txtWebsite = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtWebsite)
+        Me.txtLLP_CIN_No = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLLP_CIN_No)
+        Me.txt_dpan_no = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dpan_no)
+        Me.dtllp_end_yr = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtllp_end_yr)
+        Me.txtfinya_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinya_Name)
+        Me.txtfinya_pan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinya_pan)
+        Me.txtfinya_add = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinya_add)
+        Me.txtfinya_des = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinya_des)
+        Me.txtfinya_email = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinya_email)
+        Me.cboDSC_Tot = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboDSC_Tot)
+        Me.cboDSC_Type = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboDSC_Type)
+        Me.cboselect = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cboselect)
+        Me.txtDirector_Telno = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDirector_Telno)
+        Me.txtDSC_Remarks = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDSC_Remarks)
+        Me.txtptanam = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtptanam)
+        Me.txtptapan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtptapan)
+        Me.txtptaadd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtptaadd)
+        Me.txtptades = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtptades)
+        Me.txtptaemail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtptaemail)
+        Me.cboptaDSC_Tot = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboptaDSC_Tot)
+        Me.cboptaDSC_Type = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cboptaDSC_Type)
+        Me.cboptaselect = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cboptaselect)
+        Me.cboRoc = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboRoc)
+        Me.txtCor_name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCor_name)
+        Me.txtCor_add = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCor_add)
+        Me.cboStatus = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboStatus)
+        Me.txtAD_Add_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAD_Add_Name)
+        Me.txtAD_Add_type = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAD_Add_type)
+        Me.txtCIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCIN)
+        Me.ddl_Group = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ddl_Group)
+        Me.txt_ledParent = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledParent)
+        Me.txt_ledParentName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledParentName)
+        Me.rd_ProjId = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_ProjId)
+        Me.txt_ProjId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ProjId)
+        Me.txt_buyShortName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_buyShortName)
+        Me.txt_buyName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_buyName)
+        Me.txt_buyMname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_buyMname)
+        Me.chk_ledCheckunder = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_ledCheckunder)
+        Me.txt_ledAddr1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledAddr1)
+        Me.txt_ledCity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledCity)
+        Me.cmb_ledCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_ledCountry)
+        Me.txt_ledCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledCode)
+        Me.txt_ledUserCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledUserCode)
+        Me.txt_ledState = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledState)
+        Me.cmb_ledCont = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_ledCont)
+        Me.cmb_ledPin = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_ledPin)
+        Me.txt_ledMobile = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledMobile)
+        Me.cmb_ledContBilm = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_ledContBilm)
+        Me.txt_incTaxPanNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_incTaxPanNo)
+        Me.cmb_incNtr253 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_incNtr253)
+        Me.cmb_incNr44C = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_incNr44C)
+        Me.cmb_incSectionDtls = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_incSectionDtls)
+        Me.cmb_incSectPurchaseJewellery = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_incSectPurchaseJewellery)
+        Me.txt_ledShortCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledShortCode)
+        Me.rd_ledreport = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_ledreport)
+        Me.rd_billreport = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd_billreport)
+        Me.txt_ledTitle = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledTitle)
+        Me.txt_ledAliasName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ledAliasName)
+        Me.RadTabClassificationDetails = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.RadTabClassificationDetails)
+        Me.txtInCorDOB = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtInCorDOB)
+        Me.txtLLPinCDt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLLPinCDt)
+        Me.Cmb_AssetLev = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_AssetLev)
+        Me.Cmb_Enterprslevl = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_Enterprslevl)
+        Me.Cmb_DataCriteria = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_DataCriteria)
+        Me.Chk_Freehold = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.Chk_Freehold)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tsTabMonth_Mc_CDDA As WebControl.WebTextBox
@@ -672,4 +992,164 @@ Partial Class Frm_CompanyMas
     Friend WithEvents radAudit_bk As WebControl.WebCheckBox
     Friend WithEvents rdoAudit_bk As WebControl.WebRadioButton
     Friend WithEvents tab_form As System.Windows.Forms.TabControl
+    Friend WithEvents txtCINNo As WebControl.WebTextBox
+    Friend WithEvents txtComMailID As WebControl.WebTextBox
+    Friend WithEvents txtCompanyName As WebControl.WebTextBox
+    Friend WithEvents cmbROC As WebControl.WebCombo
+    Friend WithEvents txtAdd1 As WebControl.WebTextBox
+    Friend WithEvents txtadd2 As WebControl.WebTextBox
+    Friend WithEvents txtcity As WebControl.WebTextBox
+    Friend WithEvents txtPinCode As WebControl.WebTextBox
+    Friend WithEvents Cmbstatename As WebControl.WebCombo
+    Friend WithEvents NewCompanyControl1_DisplayName As WebControl.WebTextBox
+    Friend WithEvents NewCompanyControl1_companyname As WebControl.WebTextBox
+    Friend WithEvents NewCompanyControl1_MainCategory As WebControl.WebCombo
+    Friend WithEvents WebText_Username As WebControl.WebTextBox
+    Friend WithEvents WebText_Password As WebControl.WebTextBox
+    Friend WithEvents WebText_CIN As WebControl.WebTextBox
+    Friend WithEvents WebText_GLN As WebControl.WebTextBox
+    Friend WithEvents WebCombo_CompType As WebControl.WebCombo
+    Friend WithEvents WebCombo_PurposeComp As WebControl.WebCombo
+    Friend WithEvents WebCombo_Statepurposofcomp As WebControl.WebCombo
+    Friend WithEvents WebCombo_SubcatofComp As WebControl.WebCombo
+    Friend WithEvents dtDt_DtOfIncorp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rd_Comps As WebControl.WebCheckBox
+    Friend WithEvents rdCorp As WebControl.WebCheckBox
+    Friend WithEvents rlisY As WebControl.WebCheckBox
+    Friend WithEvents rd_listN As WebControl.WebCheckBox
+    Friend WithEvents WebText_nameinet As WebControl.WebTextBox
+    Friend WithEvents WebCombo_CINCategory As WebControl.WebCombo
+    Friend WithEvents WebText_DirName1 As WebControl.WebTextBox
+    Friend WithEvents WebText_DirNAme2 As WebControl.WebTextBox
+    Friend WithEvents WebText_DirName3 As WebControl.WebTextBox
+    Friend WithEvents WebCombo_EntityType As WebControl.WebTextBox
+    Friend WithEvents RadioButton_nonsubs As System.Windows.Forms.RadioButton
+    Friend WithEvents WebText_Subsidiary As WebControl.WebTextBox
+    Friend WithEvents RadioButton_BOD As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_CFS As System.Windows.Forms.RadioButton
+    Friend WithEvents rd_Standalone As WebControl.WebCheckBox
+    Friend WithEvents WebText_TotSubs As WebControl.WebTextBox
+    Friend WithEvents WebText_RegAdd1 As WebControl.WebTextBox
+    Friend WithEvents WebText_RegAdd1_2 As WebControl.WebTextBox
+    Friend WithEvents webText_RegCity As WebControl.WebTextBox
+    Friend WithEvents WebText_RegPin As WebControl.WebTextBox
+    Friend WithEvents WebText_RegEmail As WebControl.WebTextBox
+    Friend WithEvents WebCombo_RegDist As WebControl.WebTextBox
+    Friend WithEvents WebText_RegPhn As WebControl.WebTextBox
+    Friend WithEvents WebText_Regfax As WebControl.WebTextBox
+    Friend WithEvents WebCombo_Reg_Country As WebControl.WebCombo
+    Friend WithEvents WebCombo_Reg_State As WebControl.WebCombo
+    Friend WithEvents webText_corpAdd1 As WebControl.WebTextBox
+    Friend WithEvents WebText_corpAdd1_2 As WebControl.WebTextBox
+    Friend WithEvents WebText_Corp_City As WebControl.WebTextBox
+    Friend WithEvents WebCombo_corpDist As WebControl.WebTextBox
+    Friend WithEvents WebText_corpPin As WebControl.WebTextBox
+    Friend WithEvents WebText_corpmail As WebControl.WebTextBox
+    Friend WithEvents WebCombo_Corp_Country As WebControl.WebCombo
+    Friend WithEvents WebCombo_Corp_State As WebControl.WebCombo
+    Friend WithEvents txt_verifiedby As WebControl.WebTextBox
+    Friend WithEvents Cmb_corp_tpr_addr_sta0 As WebControl.WebCombo
+    Friend WithEvents txt_regcity As WebControl.WebTextBox
+    Friend WithEvents Cmb_Reg_Office_Issuing_Office As WebControl.WebCombo
+    Friend WithEvents Txt_ROAOnline As WebControl.WebTextBox
+    Friend WithEvents txt_aadharnum As WebControl.WebTextBox
+    Friend WithEvents txt_regpin As WebControl.WebTextBox
+    Friend WithEvents txt_regemailid As WebControl.WebTextBox
+    Friend WithEvents cmb_regofstate As WebControl.WebCombo
+    Friend WithEvents Cmb_corp_tpr_addr_Dis As WebControl.WebCombo
+    Friend WithEvents Txt_corp_tpr_add1 As WebControl.WebTextBox
+    Friend WithEvents Txt_corp_tpr_add2 As WebControl.WebTextBox
+    Friend WithEvents txt_corpcity As WebControl.WebTextBox
+    Friend WithEvents txt_corppin As WebControl.WebTextBox
+    Friend WithEvents txt_corpemailid As WebControl.WebTextBox
+    Friend WithEvents cmb_corpostate As WebControl.WebCombo
+    Friend WithEvents Cmb_corp_tpr_addr_Dis1 As WebControl.WebCombo
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents txt_CompanyNameD As WebControl.WebTextBox
+    Friend WithEvents txt_logname As WebControl.WebTextBox
+    Friend WithEvents txt_pass As WebControl.WebTextBox
+    Friend WithEvents cmb_Status As WebControl.WebCombo
+    Friend WithEvents cmb_TypeOfcomp As WebControl.WebCombo
+    Friend WithEvents Cmb_corp_tpr_addr_sta As WebControl.WebCombo
+    Friend WithEvents cmb_companyname As WebControl.WebCombo
+    Friend WithEvents rdb_verifiedyes As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdb_verifiedno As System.Windows.Forms.RadioButton
+    Friend WithEvents chkdtCinIncorporationDate As WebControl.WebCheckBox
+    Friend WithEvents dtCinIncorporationDate As WebControl.WebCheckBox
+    Friend WithEvents txtbus As WebControl.WebTextBox
+    Friend WithEvents txtPri_act As WebControl.WebTextBox
+    Friend WithEvents cboTypeEntity As WebControl.WebCombo
+    Friend WithEvents chktry_cur_bookss As WebControl.WebCheckBox
+    Friend WithEvents chk_loan_fin As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_loan_fin As WebControl.WebTextBox
+    Friend WithEvents RdoAsperoffice As WebControl.WebRadioButton
+    Friend WithEvents rdoAsperdeclaration As WebControl.WebRadioButton
+    Friend WithEvents rdoAsperDateLLP As WebControl.WebRadioButton
+    Friend WithEvents TxtAsperDateLLP As WebControl.WebTextBox
+    Friend WithEvents txtWebsite As WebControl.WebTextBox
+    Friend WithEvents txtLLP_CIN_No As WebControl.WebTextBox
+    Friend WithEvents txt_dpan_no As WebControl.WebTextBox
+    Friend WithEvents dtllp_end_yr As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtfinya_Name As WebControl.WebTextBox
+    Friend WithEvents txtfinya_pan As WebControl.WebTextBox
+    Friend WithEvents txtfinya_add As WebControl.WebTextBox
+    Friend WithEvents txtfinya_des As WebControl.WebTextBox
+    Friend WithEvents txtfinya_email As WebControl.WebTextBox
+    Friend WithEvents cboDSC_Tot As WebControl.WebCombo
+    Friend WithEvents cboDSC_Type As WebControl.WebCombo
+    Friend WithEvents cboselect As WebControl.WebTextBox
+    Friend WithEvents txtDirector_Telno As WebControl.WebTextBox
+    Friend WithEvents txtDSC_Remarks As WebControl.WebTextBox
+    Friend WithEvents txtptanam As WebControl.WebTextBox
+    Friend WithEvents txtptapan As WebControl.WebTextBox
+    Friend WithEvents txtptaadd As WebControl.WebTextBox
+    Friend WithEvents txtptades As WebControl.WebTextBox
+    Friend WithEvents txtptaemail As WebControl.WebTextBox
+    Friend WithEvents cboptaDSC_Tot As WebControl.WebCombo
+    Friend WithEvents cboptaDSC_Type As WebControl.WebTextBox
+    Friend WithEvents cboptaselect As WebControl.WebTextBox
+    Friend WithEvents cboRoc As WebControl.WebCombo
+    Friend WithEvents txtCor_name As WebControl.WebTextBox
+    Friend WithEvents txtCor_add As WebControl.WebTextBox
+    Friend WithEvents cboStatus As WebControl.WebCombo
+    Friend WithEvents txtAD_Add_Name As WebControl.WebTextBox
+    Friend WithEvents txtAD_Add_type As WebControl.WebTextBox
+    Friend WithEvents txtCIN As WebControl.WebTextBox
+    Friend WithEvents ddl_Group As WebControl.WebCombo
+    Friend WithEvents txt_ledParent As WebControl.WebTextBox
+    Friend WithEvents txt_ledParentName As WebControl.WebTextBox
+    Friend WithEvents rd_ProjId As WebControl.WebCheckBox
+    Friend WithEvents txt_ProjId As WebControl.WebTextBox
+    Friend WithEvents txt_buyShortName As WebControl.WebTextBox
+    Friend WithEvents txt_buyName As WebControl.WebTextBox
+    Friend WithEvents txt_buyMname As WebControl.WebTextBox
+    Friend WithEvents chk_ledCheckunder As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_ledAddr1 As WebControl.WebTextBox
+    Friend WithEvents txt_ledCity As WebControl.WebTextBox
+    Friend WithEvents cmb_ledCountry As WebControl.WebCombo
+    Friend WithEvents txt_ledCode As WebControl.WebTextBox
+    Friend WithEvents txt_ledUserCode As WebControl.WebTextBox
+    Friend WithEvents txt_ledState As WebControl.WebTextBox
+    Friend WithEvents cmb_ledCont As WebControl.WebCombo
+    Friend WithEvents cmb_ledPin As WebControl.WebCombo
+    Friend WithEvents txt_ledMobile As WebControl.WebTextBox
+    Friend WithEvents cmb_ledContBilm As WebControl.WebCombo
+    Friend WithEvents txt_incTaxPanNo As WebControl.WebTextBox
+    Friend WithEvents cmb_incNtr253 As WebControl.WebCombo
+    Friend WithEvents cmb_incNr44C As WebControl.WebCombo
+    Friend WithEvents cmb_incSectionDtls As WebControl.WebCombo
+    Friend WithEvents cmb_incSectPurchaseJewellery As WebControl.WebCombo
+    Friend WithEvents txt_ledShortCode As WebControl.WebTextBox
+    Friend WithEvents rd_ledreport As WebControl.WebCheckBox
+    Friend WithEvents rd_billreport As WebControl.WebCheckBox
+    Friend WithEvents txt_ledTitle As WebControl.WebTextBox
+    Friend WithEvents txt_ledAliasName As WebControl.WebTextBox
+    Friend WithEvents RadTabClassificationDetails As System.Windows.Forms.TabControl
+    Friend WithEvents txtInCorDOB As WebControl.WebTextBox
+    Friend WithEvents txtLLPinCDt As WebControl.WebTextBox
+    Friend WithEvents Cmb_AssetLev As WebControl.WebCombo
+    Friend WithEvents Cmb_Enterprslevl As WebControl.WebCombo
+    Friend WithEvents Cmb_DataCriteria As WebControl.WebCombo
+    Friend WithEvents Chk_Freehold As WebControl.WebCheckBox
 End Class

@@ -2329,6 +2329,132 @@ Partial Class Frm_DirectorMas
         Me.Controls.Add(Me.txt_CntryCode)
         Me.Cmb_Desg = New WebControl.WebCombo()
         Me.Controls.Add(Me.Cmb_Desg)
+        Me.rdBtn_Active = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdBtn_Active)
+        Me.rdBtn_In_Active = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdBtn_In_Active)
+        Me.rdBtn_Dormant = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdBtn_Dormant)
+        Me.txt_Add1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Add1)
+        Me.txt_Add2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Add2)
+        Me.txt_Pin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Pin)
+        Me.txt_Add4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Add4)
+        Me.txt_Add3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Add3)
+        Me.Cmb_CodeDist = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_CodeDist)
+        Me.txt_FName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FName)
+        Me.txt_DINNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DINNo)
+        Me.txt_PassPortNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PassPortNo)
+        Me.txt_Website = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Website)
+        Me.cmd_SaveComp = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.cmd_SaveComp)
+        Me.cmb_Title = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Title)
+        Me.DtpDOB = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDOB)
+        Me.DtpDtResignation = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDtResignation)
+        Me.DtpDtApp = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDtApp)
+        Me.Cmb_DpINBasis = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_DpINBasis)
+        Me.cmb_DIBOCA = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_DIBOCA)
+        Me.txt_ActName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ActName)
+        Me.txt_NoDirec = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_NoDirec)
+        Me.txt_AgeLim = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_AgeLim)
+        Me.txt_DIRIDNO = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DIRIDNO)
+        Me.txt_AgeLimAp = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_AgeLimAp)
+        Me.txt_DirType = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_DirType)
+        Me.cmb_RegCont = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_RegCont)
+        Me.rbMale = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbMale)
+        Me.rbFemale = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbFemale)
+        Me.rbOther = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbOther)
+        Me.txtLine1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine1)
+        Me.txtLine2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLine2)
+        Me.TxtEmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtEmail)
+        Me.TxtPhoneNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPhoneNo)
+        Me.TxtPin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPin)
+        Me.TxtMobileNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtMobileNo)
+        Me.txtOffPhoneNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOffPhoneNo)
+        Me.Txt_OffMobileNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_OffMobileNo)
+        Me.TxtFax = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtFax)
+        Me.cmbCounteryName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCounteryName)
+        Me.cmbStateName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbStateName)
+        Me.cmbDistrict = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDistrict)
+        Me.txtDin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDin)
+        Me.txtFname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFname)
+        Me.txtMName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMName)
+        Me.txtLName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtLName)
+        Me.cmbMainOccupation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbMainOccupation)
+        Me.txtpan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpan)
+        Me.txtPassport = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPassport)
+        Me.dtpResignation = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpResignation)
+        Me.dtpN1Date = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpN1Date)
+        Me.cmbGender = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbGender)
+        Me.cmbNational = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbNational)
+        Me.cmbOcuparea = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbOcuparea)
+        Me.txtDesigDate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDesigDate)
+        Me.txtPosHeld = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPosHeld)
+        Me.txtNonPosHeld = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNonPosHeld)
+        Me.txtDLNO = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDLNO)
+        Me.txtCanID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCanID)
+        Me.txtVoterId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtVoterId)
+        Me.cmbLocation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbLocation)
+        Me.cmbRelationWithDir = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbRelationWithDir)
+        Me.txtName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtName)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2477,4 +2603,67 @@ Partial Class Frm_DirectorMas
     Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
     Friend WithEvents txt_CntryCode As WebControl.WebTextBox
     Friend WithEvents Cmb_Desg As WebControl.WebCombo
+    Friend WithEvents rdBtn_Active As WebControl.WebCheckBox
+    Friend WithEvents rdBtn_In_Active As WebControl.WebCheckBox
+    Friend WithEvents rdBtn_Dormant As WebControl.WebCheckBox
+    Friend WithEvents txt_Add1 As WebControl.WebTextBox
+    Friend WithEvents txt_Add2 As WebControl.WebTextBox
+    Friend WithEvents txt_Pin As WebControl.WebTextBox
+    Friend WithEvents txt_Add4 As WebControl.WebTextBox
+    Friend WithEvents txt_Add3 As WebControl.WebTextBox
+    Friend WithEvents Cmb_CodeDist As WebControl.WebCombo
+    Friend WithEvents txt_FName As WebControl.WebTextBox
+    Friend WithEvents txt_DINNo As WebControl.WebTextBox
+    Friend WithEvents txt_PassPortNo As WebControl.WebTextBox
+    Friend WithEvents txt_Website As WebControl.WebTextBox
+    Friend WithEvents cmd_SaveComp As System.Windows.Forms.Button
+    Friend WithEvents cmb_Title As WebControl.WebCombo
+    Friend WithEvents DtpDOB As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpDtResignation As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpDtApp As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Cmb_DpINBasis As WebControl.WebCombo
+    Friend WithEvents cmb_DIBOCA As WebControl.WebCombo
+    Friend WithEvents txt_ActName As WebControl.WebTextBox
+    Friend WithEvents txt_NoDirec As WebControl.WebTextBox
+    Friend WithEvents txt_AgeLim As WebControl.WebTextBox
+    Friend WithEvents txt_DIRIDNO As WebControl.WebTextBox
+    Friend WithEvents txt_AgeLimAp As WebControl.WebTextBox
+    Friend WithEvents txt_DirType As WebControl.WebTextBox
+    Friend WithEvents cmb_RegCont As WebControl.WebCombo
+    Friend WithEvents rbMale As WebControl.WebRadioButton
+    Friend WithEvents rbFemale As WebControl.WebRadioButton
+    Friend WithEvents rbOther As WebControl.WebRadioButton
+    Friend WithEvents txtLine1 As WebControl.WebTextBox
+    Friend WithEvents txtLine2 As WebControl.WebTextBox
+    Friend WithEvents TxtEmail As WebControl.WebTextBox
+    Friend WithEvents TxtPhoneNo As WebControl.WebTextBox
+    Friend WithEvents TxtPin As WebControl.WebTextBox
+    Friend WithEvents TxtMobileNo As WebControl.WebTextBox
+    Friend WithEvents txtOffPhoneNo As WebControl.WebTextBox
+    Friend WithEvents Txt_OffMobileNo As WebControl.WebTextBox
+    Friend WithEvents TxtFax As WebControl.WebTextBox
+    Friend WithEvents cmbCounteryName As WebControl.WebCombo
+    Friend WithEvents cmbStateName As WebControl.WebCombo
+    Friend WithEvents cmbDistrict As WebControl.WebCombo
+    Friend WithEvents txtDin As WebControl.WebTextBox
+    Friend WithEvents txtFname As WebControl.WebTextBox
+    Friend WithEvents txtMName As WebControl.WebTextBox
+    Friend WithEvents txtLName As WebControl.WebTextBox
+    Friend WithEvents cmbMainOccupation As WebControl.WebCombo
+    Friend WithEvents txtpan As WebControl.WebTextBox
+    Friend WithEvents txtPassport As WebControl.WebTextBox
+    Friend WithEvents dtpResignation As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpN1Date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbGender As WebControl.WebCombo
+    Friend WithEvents cmbNational As WebControl.WebCombo
+    Friend WithEvents cmbOcuparea As WebControl.WebCombo
+    Friend WithEvents txtDesigDate As WebControl.WebTextBox
+    Friend WithEvents txtPosHeld As WebControl.WebTextBox
+    Friend WithEvents txtNonPosHeld As WebControl.WebTextBox
+    Friend WithEvents txtDLNO As WebControl.WebTextBox
+    Friend WithEvents txtCanID As WebControl.WebTextBox
+    Friend WithEvents txtVoterId As WebControl.WebTextBox
+    Friend WithEvents cmbLocation As WebControl.WebCombo
+    Friend WithEvents cmbRelationWithDir As WebControl.WebCombo
+    Friend WithEvents txtName As WebControl.WebTextBox
 End Class

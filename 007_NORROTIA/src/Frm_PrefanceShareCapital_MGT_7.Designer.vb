@@ -771,6 +771,243 @@ Partial Class Frm_PrefanceShareCapital_MGT_7
         Me.Controls.Add(Me.__naa885d1d2fc9879a4af1d726)
         Me.__n14c85afd45ee6028313acea4 = New System.Windows.Forms.TextBox()
         Me.Controls.Add(Me.__n14c85afd45ee6028313acea4)
+        Me.txt_ClassName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ClassName)
+        Me.Pnl_Decrease_Others = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Decrease_Others)
+        Me.Col_Breakup_TotalPaidupAmount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_Breakup_TotalPaidupAmount)
+        Me.Pnl_IncreaseDuringYear = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_IncreaseDuringYear)
+        Me.Col_Breakup_TotalPremium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_Breakup_TotalPremium)
+        Me.Pnl_Increase_Issues = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Increase_Issues)
+        Me.Pnl_Increase_Reissue = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Increase_Reissue)
+        Me.Pnl_Increase_Others = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Increase_Others)
+        Me.Pnl_DecreaseDuringYear = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_DecreaseDuringYear)
+        Me.Pnl_Decrease_Redemption = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Decrease_Redemption)
+        Me.Pnl_Decrease_Forfeited = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Decrease_Forfeited)
+        Me.Pnl_Decrease_Reduction = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Decrease_Reduction)
+        Me.Txt_EY_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_EY_NumberOfShares)
+        Me.Pnl_EndOfYear = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_EndOfYear)
+        Me.Col_Breakup_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_Breakup_NumberOfShares)
+        Me.Col_Breakup_TotalNominalAmount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_Breakup_TotalNominalAmount)
+        Me.Pnl_TND_Officer = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_TND_Officer)
+        Me.Rdb_TND_Officer_Yes = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_TND_Officer_Yes)
+        Me.Rdb_TND_Officer_No = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_TND_Officer_No)
+        Me.Txt_TND_Before_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_TND_Before_NumberOfShares)
+        Me.Pnl_TND_Before = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_TND_Before)
+        Me.Col_TND_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_TND_NumberOfShares)
+        Me.Col_TND_FaceValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_TND_FaceValue)
+        Me.Txt_TND_Before_FaceValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_TND_Before_FaceValue)
+        Me.Txt_TND_After_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_TND_After_NumberOfShares)
+        Me.Pnl_TND_After = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_TND_After)
+        Me.Txt_TND_After_FaceValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_TND_After_FaceValue)
+        Me.Txt_1A_CT_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_CT_AmountPerShare)
+        Me.Txt_1A_IC_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_IC_AmountPerShare)
+        Me.Txt_1A_SC_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_SC_AmountPerShare)
+        Me.Txt_1A_PC_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_PC_AmountPerShare)
+        Me.Txt_1A_IS_NominalValuePerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_IS_NominalValuePerShare)
+        Me.Txt_1A_IS_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_1A_IS_AmountPerShare)
+        Me.Txt_INC3_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_INC3_NumberOfShares)
+        Me.Txt_INC2_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_INC2_NumberOfShares)
+        Me.Txt_INC_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_INC_NumberOfShares)
+        Me.Txt_DEC1_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_DEC1_NumberOfShares)
+        Me.Txt_DEC2_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_DEC2_NumberOfShares)
+        Me.Txt_DEC3_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_DEC3_NumberOfShares)
+        Me.Txt_DEC4_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_DEC4_NumberOfShares)
+        Me.Txt_BY_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_BY_NumberOfShares)
+        Me.Col_NumberOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_NumberOfShares)
+        Me.Pnl_Authorized_Capital = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Authorized_Capital)
+        Me.Col_NominalValuePerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_NominalValuePerShare)
+        Me.Col_AmountPerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Col_AmountPerShare)
+        Me.Pnl_Issued_Capital = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Issued_Capital)
+        Me.Pnl_Subscribed_Capital = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Subscribed_Capital)
+        Me.Pnl_Paidup_Capital = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Paidup_Capital)
+        Me.Pnl_Increase_Share_Capital = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_Increase_Share_Capital)
+        Me.Pnl_BeginningOfYear = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.Pnl_BeginningOfYear)
+        Me.Text50 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text50)
+        Me.Text41 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text41)
+        Me.Text44 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text44)
+        Me.Text16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text16)
+        Me.Text12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text12)
+        Me.Text25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text25)
+        Me.Text20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text20)
+        Me.Text33 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text33)
+        Me.Text37 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text37)
+        Me.Text51 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Text51)
+        Me.txtAggregate_amount_ofSahres_T = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAggregate_amount_ofSahres_T)
+        Me.txtAggregate_amount_ofSahres_r_T = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAggregate_amount_ofSahres_r_T)
+        Me.txtOthers_specify_Increase = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthers_specify_Increase)
+        Me.txtAggregate_nominal_ofSahres_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAggregate_nominal_ofSahres_3)
+        Me.txtTotal_premium_ofSahres_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotal_premium_ofSahres_3)
+        Me.txtOthers_specify_Decrease = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthers_specify_Decrease)
+        Me.txtAggregate_nominal_ofSahres_r_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAggregate_nominal_ofSahres_r_4)
+        Me.txtTotal_premium_ofSahres_r_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotal_premium_ofSahres_r_4)
+        Me.txtFace_value_before_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFace_value_before_split)
+        Me.txtFace_value_after_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFace_value_after_split)
+        Me.txtNosher_Befor_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNosher_Befor_split)
+        Me.txtNoShares_after_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoShares_after_split)
+        Me.txtCumulative_pref_redeem_class_Preference1_T = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCumulative_pref_redeem_class_Preference1_T)
+        Me.group6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.group6)
+        Me.Number11_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Number11_4)
+        Me.Number11_6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Number11_6)
+        Me.txtCumulative_pref_redeem_class_Preference1_C_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCumulative_pref_redeem_class_Preference1_C_1)
+        Me.txtCumulative_pref_redeem_class_Preference1_C = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCumulative_pref_redeem_class_Preference1_C)
+        Me.txtCumulative_pref_redeem_class_Preference1_r_T = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCumulative_pref_redeem_class_Preference1_r_T)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents txt_ClassName As WebControl.WebTextBox
+    Friend WithEvents Pnl_Decrease_Others As System.Windows.Forms.Panel
+    Friend WithEvents Col_Breakup_TotalPaidupAmount As WebControl.WebTextBox
+    Friend WithEvents Pnl_IncreaseDuringYear As System.Windows.Forms.Panel
+    Friend WithEvents Col_Breakup_TotalPremium As WebControl.WebTextBox
+    Friend WithEvents Pnl_Increase_Issues As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Increase_Reissue As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Increase_Others As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_DecreaseDuringYear As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Decrease_Redemption As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Decrease_Forfeited As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Decrease_Reduction As System.Windows.Forms.Panel
+    Friend WithEvents Txt_EY_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Pnl_EndOfYear As System.Windows.Forms.Panel
+    Friend WithEvents Col_Breakup_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Col_Breakup_TotalNominalAmount As WebControl.WebTextBox
+    Friend WithEvents Pnl_TND_Officer As System.Windows.Forms.Panel
+    Friend WithEvents Rdb_TND_Officer_Yes As WebControl.WebRadioButton
+    Friend WithEvents Rdb_TND_Officer_No As WebControl.WebRadioButton
+    Friend WithEvents Txt_TND_Before_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Pnl_TND_Before As System.Windows.Forms.Panel
+    Friend WithEvents Col_TND_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Col_TND_FaceValue As WebControl.WebTextBox
+    Friend WithEvents Txt_TND_Before_FaceValue As WebControl.WebTextBox
+    Friend WithEvents Txt_TND_After_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Pnl_TND_After As System.Windows.Forms.Panel
+    Friend WithEvents Txt_TND_After_FaceValue As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_CT_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_IC_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_SC_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_PC_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_IS_NominalValuePerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_1A_IS_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Txt_INC3_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_INC2_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_INC_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_DEC1_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_DEC2_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_DEC3_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_DEC4_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Txt_BY_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Col_NumberOfShares As WebControl.WebTextBox
+    Friend WithEvents Pnl_Authorized_Capital As System.Windows.Forms.Panel
+    Friend WithEvents Col_NominalValuePerShare As WebControl.WebTextBox
+    Friend WithEvents Col_AmountPerShare As WebControl.WebTextBox
+    Friend WithEvents Pnl_Issued_Capital As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Subscribed_Capital As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Paidup_Capital As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_Increase_Share_Capital As System.Windows.Forms.Panel
+    Friend WithEvents Pnl_BeginningOfYear As System.Windows.Forms.Panel
+    Friend WithEvents Text50 As WebControl.WebTextBox
+    Friend WithEvents Text41 As WebControl.WebTextBox
+    Friend WithEvents Text44 As WebControl.WebTextBox
+    Friend WithEvents Text16 As WebControl.WebTextBox
+    Friend WithEvents Text12 As WebControl.WebTextBox
+    Friend WithEvents Text25 As WebControl.WebTextBox
+    Friend WithEvents Text20 As WebControl.WebTextBox
+    Friend WithEvents Text33 As WebControl.WebTextBox
+    Friend WithEvents Text37 As WebControl.WebTextBox
+    Friend WithEvents Text51 As WebControl.WebTextBox
+    Friend WithEvents txtAggregate_amount_ofSahres_T As WebControl.WebTextBox
+    Friend WithEvents txtAggregate_amount_ofSahres_r_T As WebControl.WebTextBox
+    Friend WithEvents txtOthers_specify_Increase As WebControl.WebTextBox
+    Friend WithEvents txtAggregate_nominal_ofSahres_3 As WebControl.WebTextBox
+    Friend WithEvents txtTotal_premium_ofSahres_3 As WebControl.WebTextBox
+    Friend WithEvents txtOthers_specify_Decrease As WebControl.WebTextBox
+    Friend WithEvents txtAggregate_nominal_ofSahres_r_4 As WebControl.WebTextBox
+    Friend WithEvents txtTotal_premium_ofSahres_r_4 As WebControl.WebTextBox
+    Friend WithEvents txtFace_value_before_split As WebControl.WebTextBox
+    Friend WithEvents txtFace_value_after_split As WebControl.WebTextBox
+    Friend WithEvents txtNosher_Befor_split As WebControl.WebTextBox
+    Friend WithEvents txtNoShares_after_split As WebControl.WebTextBox
+    Friend WithEvents txtCumulative_pref_redeem_class_Preference1_T As WebControl.WebTextBox
+    Friend WithEvents group6 As WebControl.WebTextBox
+    Friend WithEvents Number11_4 As WebControl.WebTextBox
+    Friend WithEvents Number11_6 As WebControl.WebTextBox
+    Friend WithEvents txtCumulative_pref_redeem_class_Preference1_C_1 As WebControl.WebTextBox
+    Friend WithEvents txtCumulative_pref_redeem_class_Preference1_C As WebControl.WebTextBox
+    Friend WithEvents txtCumulative_pref_redeem_class_Preference1_r_T As WebControl.WebTextBox
 End Class

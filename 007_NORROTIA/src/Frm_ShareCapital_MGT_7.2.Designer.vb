@@ -981,6 +981,218 @@ Partial Class Frm_ShareCapital_MGT_7
         Me.Controls.Add(Me.__nee9040f65c341855e070ff43)
         Me.__n8655173af1ec080de2dae0c6 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
+        Me.txt_no_variable_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_no_variable_prev)
+        Me.txt_bonus_per_customer_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_bonus_per_customer_prev)
+        Me.txt_customer_total_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_customer_total_prev)
+        Me.txt_custom_total_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_custom_total_prev)
+        Me.txt_sensitiy_analysi_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sensitiy_analysi_prev)
+        Me.txt_consultancy_benifits_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_consultancy_benifits_prev)
+        Me.txt_director_emolument_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_director_emolument_prev)
+        Me.txt_total_emloument_to_auditors_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_total_emloument_to_auditors_prev)
+        Me.txt_employmt_benifits_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_employmt_benifits_prev)
+        Me.txt_pension_scheme_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pension_scheme_prev)
+        Me.txt_medical_benefit_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_medical_benefit_prev)
+        Me.txt_contributon_to_pension_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_contributon_to_pension_prev)
+        Me.txt_face_before_Split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_face_before_Split)
+        Me.txt_face_after_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_face_after_split)
+        Me.txt_no_share_befr_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_no_share_befr_split)
+        Me.txt_no_share_after_split = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_no_share_after_split)
+        Me.txt_auditrs_remuneration_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_auditrs_remuneration_prev)
+        Me.txt_compenesation_for_loss_office_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_compenesation_for_loss_office_prev)
+        Me.txt_employmt_benifits = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_employmt_benifits)
+        Me.txt_consultancy_benifits = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_consultancy_benifits)
+        Me.txt_total_emloument_to_auditors = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_total_emloument_to_auditors)
+        Me.txt_medical_benefit = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_medical_benefit)
+        Me.txt_contributon_to_pension = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_contributon_to_pension)
+        Me.txt_pension_scheme = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pension_scheme)
+        Me.txt_aggreagate_emolument = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_aggreagate_emolument)
+        Me.txt_pro_taxation_emolument = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pro_taxation_emolument)
+        Me.txt_compenesation_for_loss_office = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_compenesation_for_loss_office)
+        Me.txt_auditrs_remuneration = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_auditrs_remuneration)
+        Me.txt_total_emoluments = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_total_emoluments)
+        Me.txt_gain_from_SDA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_gain_from_SDA)
+        Me.txt_compensation_from_employment = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_compensation_from_employment)
+        Me.txt_gain_from_ISO = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_gain_from_ISO)
+        Me.txt_gain_on_exercise = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_gain_on_exercise)
+        Me.txt_short_term_bonus_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_short_term_bonus_prev)
+        Me.txt_total_emoluments_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_total_emoluments_prev)
+        Me.txt_compensation_from_employment_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_compensation_from_employment_prev)
+        Me.txt_deduct_of_all_leave_prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_deduct_of_all_leave_prev)
+        Me.GrpPreviousYear = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.GrpPreviousYear)
+        Me.LblFormCode = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.LblFormCode)
+        Me.LblEquityCode = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.LblEquityCode)
+        Me.TxtPreviousYear1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPreviousYear1)
+        Me.LblPreferenceCode = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.LblPreferenceCode)
+        Me.TxtPreviousYear2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPreviousYear2)
+        Me.TxtPreviousYear3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPreviousYear3)
+        Me.TxtPreviousYear4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtPreviousYear4)
+        Me.CMN_57_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_57_0)
+        Me.CMN_61_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_61_0)
+        Me.CMN_63_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_63_0)
+        Me.CMN_59_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_59_0)
+        Me.CMN_55_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_55_0)
+        Me.CMN_49_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_49_0)
+        Me.CMN_53_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_53_0)
+        Me.TotalPreference1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TotalPreference1)
+        Me.CMN_51_0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMN_51_0)
+        Me.TotalOrdinery1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TotalOrdinery1)
+        Me.TotalReduction1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TotalReduction1)
+        Me.TxtName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtName1)
+        Me.TxtParticulars3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars3)
+        Me.TxtParticulars1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars1)
+        Me.TxtParticulars2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars2)
+        Me.TxtName2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtName2)
+        Me.TxtParticulars6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars6)
+        Me.TxtParticulars4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars4)
+        Me.TxtParticulars5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtParticulars5)
+        Me.lbl_Row13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row13)
+        Me.lbl_Col3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Col3)
+        Me.lbl_Row14 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row14)
+        Me.lbl_Row15 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row15)
+        Me.lbl_Row16 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row16)
+        Me.lbl_Row17 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row17)
+        Me.lbl_Row02 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row02)
+        Me.lbl_Col4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Col4)
+        Me.lbl_Row03 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row03)
+        Me.lbl_Row04 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row04)
+        Me.lbl_Row05 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row05)
+        Me.lbl_Row06 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row06)
+        Me.lbl_Row07 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row07)
+        Me.lbl_Row08 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row08)
+        Me.lbl_Row09 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row09)
+        Me.lbl_Row10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row10)
+        Me.lbl_Row11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row11)
+        Me.lbl_Row12 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row12)
+        Me.lbl_Row18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row18)
+        Me.lbl_Col1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Col1)
+        Me.lbl_Col2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Col2)
+        Me.lbl_Row19 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row19)
+        Me.lbl_Row20 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row20)
+        Me.grp_Choice = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_Choice)
+        Me.rdo_ChoiceYes = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_ChoiceYes)
+        Me.lbl_SubRow1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_SubRow1)
+        Me.lbl_SubCol1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_SubCol1)
+        Me.txt_Sub1C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Sub1C1)
+        Me.lbl_SubCol2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_SubCol2)
+        Me.txt_Sub1C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Sub1C2)
+        Me.lbl_SubRow2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_SubRow2)
+        Me.txt_Sub2C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Sub2C1)
+        Me.txt_Sub2C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Sub2C2)
+        Me.tbx_Cur = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbx_Cur)
+        Me.txt_rightSISMnf = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_rightSISMnf)
+        Me.tbx_Prev = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbx_Prev)
+        Me.tbx_Turn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbx_Turn)
+        Me.txt_cmn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cmn)
+        Me.txt_InstrCapRedem = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_InstrCapRedem)
+        Me.txt_ECSES = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ECSES)
+        Me.txt_IncrDecr = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_IncrDecr)
+        Me.lbl_Row01 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Row01)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents lblclassname As WebControl.WebTextBox
@@ -1030,4 +1242,110 @@ Partial Class Frm_ShareCapital_MGT_7
     Friend WithEvents __n7991e5727f4e5f4d6d8e679e As WebControl.WebTextBox
     Friend WithEvents __nee9040f65c341855e070ff43 As WebControl.WebTextBox
     Friend WithEvents __n8655173af1ec080de2dae0c6 As WebControl.WebTextBox
+    Friend WithEvents txt_no_variable_prev As WebControl.WebTextBox
+    Friend WithEvents txt_bonus_per_customer_prev As WebControl.WebTextBox
+    Friend WithEvents txt_customer_total_prev As WebControl.WebTextBox
+    Friend WithEvents txt_custom_total_prev As WebControl.WebTextBox
+    Friend WithEvents txt_sensitiy_analysi_prev As WebControl.WebTextBox
+    Friend WithEvents txt_consultancy_benifits_prev As WebControl.WebTextBox
+    Friend WithEvents txt_director_emolument_prev As WebControl.WebTextBox
+    Friend WithEvents txt_total_emloument_to_auditors_prev As WebControl.WebTextBox
+    Friend WithEvents txt_employmt_benifits_prev As WebControl.WebTextBox
+    Friend WithEvents txt_pension_scheme_prev As WebControl.WebTextBox
+    Friend WithEvents txt_medical_benefit_prev As WebControl.WebTextBox
+    Friend WithEvents txt_contributon_to_pension_prev As WebControl.WebTextBox
+    Friend WithEvents txt_face_before_Split As WebControl.WebTextBox
+    Friend WithEvents txt_face_after_split As WebControl.WebTextBox
+    Friend WithEvents txt_no_share_befr_split As WebControl.WebTextBox
+    Friend WithEvents txt_no_share_after_split As WebControl.WebTextBox
+    Friend WithEvents txt_auditrs_remuneration_prev As WebControl.WebTextBox
+    Friend WithEvents txt_compenesation_for_loss_office_prev As WebControl.WebTextBox
+    Friend WithEvents txt_employmt_benifits As WebControl.WebTextBox
+    Friend WithEvents txt_consultancy_benifits As WebControl.WebTextBox
+    Friend WithEvents txt_total_emloument_to_auditors As WebControl.WebTextBox
+    Friend WithEvents txt_medical_benefit As WebControl.WebTextBox
+    Friend WithEvents txt_contributon_to_pension As WebControl.WebTextBox
+    Friend WithEvents txt_pension_scheme As WebControl.WebTextBox
+    Friend WithEvents txt_aggreagate_emolument As WebControl.WebTextBox
+    Friend WithEvents txt_pro_taxation_emolument As WebControl.WebTextBox
+    Friend WithEvents txt_compenesation_for_loss_office As WebControl.WebTextBox
+    Friend WithEvents txt_auditrs_remuneration As WebControl.WebTextBox
+    Friend WithEvents txt_total_emoluments As WebControl.WebTextBox
+    Friend WithEvents txt_gain_from_SDA As WebControl.WebTextBox
+    Friend WithEvents txt_compensation_from_employment As WebControl.WebTextBox
+    Friend WithEvents txt_gain_from_ISO As WebControl.WebTextBox
+    Friend WithEvents txt_gain_on_exercise As WebControl.WebTextBox
+    Friend WithEvents txt_short_term_bonus_prev As WebControl.WebTextBox
+    Friend WithEvents txt_total_emoluments_prev As WebControl.WebTextBox
+    Friend WithEvents txt_compensation_from_employment_prev As WebControl.WebTextBox
+    Friend WithEvents txt_deduct_of_all_leave_prev As WebControl.WebTextBox
+    Friend WithEvents GrpPreviousYear As System.Windows.Forms.GroupBox
+    Friend WithEvents LblFormCode As System.Windows.Forms.Label
+    Friend WithEvents LblEquityCode As System.Windows.Forms.Label
+    Friend WithEvents TxtPreviousYear1 As WebControl.WebTextBox
+    Friend WithEvents LblPreferenceCode As System.Windows.Forms.Label
+    Friend WithEvents TxtPreviousYear2 As WebControl.WebTextBox
+    Friend WithEvents TxtPreviousYear3 As WebControl.WebTextBox
+    Friend WithEvents TxtPreviousYear4 As WebControl.WebTextBox
+    Friend WithEvents CMN_57_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_61_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_63_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_59_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_55_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_49_0 As WebControl.WebTextBox
+    Friend WithEvents CMN_53_0 As WebControl.WebTextBox
+    Friend WithEvents TotalPreference1 As WebControl.WebTextBox
+    Friend WithEvents CMN_51_0 As WebControl.WebTextBox
+    Friend WithEvents TotalOrdinery1 As WebControl.WebTextBox
+    Friend WithEvents TotalReduction1 As WebControl.WebTextBox
+    Friend WithEvents TxtName1 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars3 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars1 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars2 As WebControl.WebTextBox
+    Friend WithEvents TxtName2 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars6 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars4 As WebControl.WebTextBox
+    Friend WithEvents TxtParticulars5 As WebControl.WebTextBox
+    Friend WithEvents lbl_Row13 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Col3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row17 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row02 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Col4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row03 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row04 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row05 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row06 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row07 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row08 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row18 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Col1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Col2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Row20 As System.Windows.Forms.Label
+    Friend WithEvents grp_Choice As System.Windows.Forms.GroupBox
+    Friend WithEvents rdo_ChoiceYes As WebControl.WebRadioButton
+    Friend WithEvents lbl_SubRow1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_SubCol1 As System.Windows.Forms.Label
+    Friend WithEvents txt_Sub1C1 As WebControl.WebTextBox
+    Friend WithEvents lbl_SubCol2 As System.Windows.Forms.Label
+    Friend WithEvents txt_Sub1C2 As WebControl.WebTextBox
+    Friend WithEvents lbl_SubRow2 As System.Windows.Forms.Label
+    Friend WithEvents txt_Sub2C1 As WebControl.WebTextBox
+    Friend WithEvents txt_Sub2C2 As WebControl.WebTextBox
+    Friend WithEvents tbx_Cur As WebControl.WebTextBox
+    Friend WithEvents txt_rightSISMnf As WebControl.WebTextBox
+    Friend WithEvents tbx_Prev As WebControl.WebTextBox
+    Friend WithEvents tbx_Turn As WebControl.WebTextBox
+    Friend WithEvents txt_cmn As WebControl.WebTextBox
+    Friend WithEvents txt_InstrCapRedem As WebControl.WebTextBox
+    Friend WithEvents txt_ECSES As WebControl.WebTextBox
+    Friend WithEvents txt_IncrDecr As WebControl.WebTextBox
+    Friend WithEvents lbl_Row01 As System.Windows.Forms.Label
 End Class

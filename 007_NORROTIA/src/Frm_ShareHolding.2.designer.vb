@@ -2425,6 +2425,858 @@ Partial Class Frm_ShareHolding
         Me.Controls.Add(Me.lbl_ShareCol3)
         Me.lbl_ShareRow16 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_ShareRow16)
+        Me.TB_ROC_PromoterNS1_Previous_FirmLLP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_FirmLLP)
+        Me.TB_ROC_PromoterNS1_Previous_Others1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_Others1)
+        Me.TB_ROC_PromoterNS1_Previous_Subsidiary = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_Subsidiary)
+        Me.TB_ROC_PromoterNS1_Previous_LLP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_LLP)
+        Me.TB_ROC_PromoterNS1_Previous_IndividualHUF = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_IndividualHUF)
+        Me.TB_ROC_PromoterNS1_Previous_InCorpBody = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_InCorpBody)
+        Me.TB_ROC_PromoterNS1_Previous_UnderUniv = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_UnderUniv)
+        Me.TB_ROC_PromoterNS1_Previous_Directors = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_Directors)
+        Me.TB_ROC_PromoterNS1_Previous_ExpPeronCom = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_ExpPeronCom)
+        Me.TB_ROC_PromoterNS1_Previous_NRIForeign = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_NRIForeign)
+        Me.TB_ROC_PromoterNS1_Previous_NRINonRepat = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_NRINonRepat)
+        Me.TB_ROC_PromoterNS1_Previous_BVPs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_BVPs)
+        Me.TB_ROC_PromoterNS1_Previous_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_ROC_PromoterNS1_Previous_Total)
+        Me.TB_CH_SubCommon_TS_Previous_Promoters = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_CH_SubCommon_TS_Previous_Promoters)
+        Me.TB_CH_Privilege_TotalShareholder_Previous_Subsidiary = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_CH_Privilege_TotalShareholder_Previous_Subsidiary)
+        Me.TB_CH_Privilege_TotalShareholder_Previous_Others = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_CH_Privilege_TotalShareholder_Previous_Others)
+        Me.TB_CH_SubCommon_TS_Previous_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_CH_SubCommon_TS_Previous_Total)
+        Me.__na12871fee210fb8619291eae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na12871fee210fb8619291eae)
+        Me.__n7a45afc107896daa762b4939 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7a45afc107896daa762b4939)
+        Me.__na784a056866de4b77e188393 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na784a056866de4b77e188393)
+        Me.__n6bd92ceb13f2f8646af0b964 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n6bd92ceb13f2f8646af0b964)
+        Me.__nfd43c46a32827174ded67c66 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nfd43c46a32827174ded67c66)
+        Me.__nd6eb61185349af5834ca3f40 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd6eb61185349af5834ca3f40)
+        Me.__ne3e334b9572c1ffaa6f92aee = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne3e334b9572c1ffaa6f92aee)
+        Me.__n01570302732b5458e82bf2b3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n01570302732b5458e82bf2b3)
+        Me.__nebf16fe7c400f116de46b932 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nebf16fe7c400f116de46b932)
+        Me.__nbe626255b985e345f5d5e023 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbe626255b985e345f5d5e023)
+        Me.__n94b6d7efebcc0a9b91c8b7d4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n94b6d7efebcc0a9b91c8b7d4)
+        Me.__n71e44ad13a62c1ea8c843189 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n71e44ad13a62c1ea8c843189)
+        Me.__n864eaceabbeec03b16ec5ee4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n864eaceabbeec03b16ec5ee4)
+        Me.__n59de9659aa68ef0274f5b310 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n59de9659aa68ef0274f5b310)
+        Me.__n373f49926f195fbfd091394b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n373f49926f195fbfd091394b)
+        Me.__n1e2eadba7fb98449151906ce = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1e2eadba7fb98449151906ce)
+        Me.__n3e60aa79a49adc360cb6fd1b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3e60aa79a49adc360cb6fd1b)
+        Me.__n128989930f03905ed4506023 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n128989930f03905ed4506023)
+        Me.__n6f8fa5feb9d88713c8bae7c3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n6f8fa5feb9d88713c8bae7c3)
+        Me.__n6d7b54f0ec7443b5090dc85a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n6d7b54f0ec7443b5090dc85a)
+        Me.__nd7b7af63870551553faf46d2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd7b7af63870551553faf46d2)
+        Me.__nd8f68e8a6cc3911d489ff301 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd8f68e8a6cc3911d489ff301)
+        Me.__n0473cd25797cf73bdd04c61a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n0473cd25797cf73bdd04c61a)
+        Me.__n817a8eb3e78d86de4f46ae08 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n817a8eb3e78d86de4f46ae08)
+        Me.__n216aad30ea7f64d1050f8268 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n216aad30ea7f64d1050f8268)
+        Me.__ne0c06eba2f471b2fd8b6b4c8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne0c06eba2f471b2fd8b6b4c8)
+        Me.__nd5ed949ae07bd0a886af07b6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd5ed949ae07bd0a886af07b6)
+        Me.__n4fa6a745891da8c465f62189 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n4fa6a745891da8c465f62189)
+        Me.__ne8822f532ae9349b2b5743c4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne8822f532ae9349b2b5743c4)
+        Me.__n51b05cecae8a29507731d305 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n51b05cecae8a29507731d305)
+        Me.__n34a6d9e79e0e668b4d0283fa = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n34a6d9e79e0e668b4d0283fa)
+        Me.__nea46a36dd6711d4b9757a4a3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nea46a36dd6711d4b9757a4a3)
+        Me.__nc1d6126f82e0c9693fa673c4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc1d6126f82e0c9693fa673c4)
+        Me.__n73907589101a7e8ab83178e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n73907589101a7e8ab83178e7)
+        Me.__nb80d00ff2021d295c1d7ac48 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nb80d00ff2021d295c1d7ac48)
+        Me.__nc2af9027bdd4ca217729bb92 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc2af9027bdd4ca217729bb92)
+        Me.__nf14d0b72b8bd9edd441c881b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf14d0b72b8bd9edd441c881b)
+        Me.__n7d773ae93d86b415303e01dd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7d773ae93d86b415303e01dd)
+        Me.__n31609426297325bdb28c86ab = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n31609426297325bdb28c86ab)
+        Me.__n170f7f9197ab92fa15a0a1ab = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n170f7f9197ab92fa15a0a1ab)
+        Me.__ne492ba2583428d98c712a540 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne492ba2583428d98c712a540)
+        Me.__nc34a0b4e6f1297c63e046fcd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc34a0b4e6f1297c63e046fcd)
+        Me.__n372e4987009545e435e6f1e8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n372e4987009545e435e6f1e8)
+        Me.__n13e645db6ab5483ac7a1529f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n13e645db6ab5483ac7a1529f)
+        Me.__n323b730f87b4e7cc0948351a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n323b730f87b4e7cc0948351a)
+        Me.txt_Col2_Total1NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total1NoClm)
+        Me.txt_Col2_GrandTotal1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal1)
+        Me.txt_Col2_Total2BP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total2BP)
+        Me.txt_Col2_GrandTotal2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal2)
+        Me.txt_Col2_Total4NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total4NoClm)
+        Me.txt_Col2_Total5NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total5NoClm)
+        Me.txt_Col2_Total6BP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total6BP)
+        Me.txt_Col2_Total7CP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total7CP)
+        Me.txt_Col2_Total8CP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total8CP)
+        Me.txt_Col2_GrandTotal8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal8)
+        Me.txt_Col2_Total9CP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_Total9CP)
+        Me.txt_Col2_GrandTotal9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal9)
+        Me.txt_Col2_GrandTotal5HD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal5HD)
+        Me.txt_Col1_Total3NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total3NoClm)
+        Me.txt_Col1_Total4NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total4NoClm)
+        Me.txt_Col1_Total1NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total1NoClm)
+        Me.txt_Col1_Total2NoClm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total2NoClm)
+        Me.txt_Col2_GrandTotal3Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col2_GrandTotal3Total)
+        Me.txt_Col3_GrandTotal1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col3_GrandTotal1)
+        Me.txt_Col3_GrandTotal2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col3_GrandTotal2)
+        Me.txt_Col1_Total1BP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total1BP)
+        Me.txt_Col1_Total1CP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total1CP)
+        Me.txt_Col1_Total1HD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Col1_Total1HD)
+        Me.tabAdditionalItems = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabAdditionalItems)
+        Me.txtsajprevtot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsajprevtot)
+        Me.txtsAJ6S_tot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsAJ6S_tot)
+        Me.txtsAJpresa6_tot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsAJpresa6_tot)
+        Me.txt_441258 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441258)
+        Me.txt_440203 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440203)
+        Me.txt_441259 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441259)
+        Me.txt_440205 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440205)
+        Me.txt_441260 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441260)
+        Me.txt_440207 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440207)
+        Me.txt_441261 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441261)
+        Me.txt_441262 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441262)
+        Me.txt_440211 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440211)
+        Me.txt_441263 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441263)
+        Me.txt_440213 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440213)
+        Me.txt_441264 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441264)
+        Me.txt_440215 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440215)
+        Me.txt_441265 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441265)
+        Me.txt_440217 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440217)
+        Me.txt_441266 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441266)
+        Me.txt_440219 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440219)
+        Me.txt_441267 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441267)
+        Me.txt_440221 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440221)
+        Me.txt_441268 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441268)
+        Me.txt_440223 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440223)
+        Me.txt_441269 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441269)
+        Me.txt_440225 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440225)
+        Me.txt_441270 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441270)
+        Me.txt_440227 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440227)
+        Me.txt_441271 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441271)
+        Me.txt_440229 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440229)
+        Me.txt_441272 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441272)
+        Me.txt_440231 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440231)
+        Me.txt_441273 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441273)
+        Me.txt_440233 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440233)
+        Me.txt_441274 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441274)
+        Me.txt_440235 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440235)
+        Me.txt_441275 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441275)
+        Me.txt_440237 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440237)
+        Me.txt_441276 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441276)
+        Me.txt_441239 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441239)
+        Me.txt_441244 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441244)
+        Me.txt_441249 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441249)
+        Me.txt_441250 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441250)
+        Me.txt_441251 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441251)
+        Me.txt_441252 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441252)
+        Me.txt_441253 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441253)
+        Me.txt_441254 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441254)
+        Me.txt_441255 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441255)
+        Me.txt_441256 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441256)
+        Me.txt_441257 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_441257)
+        Me.txt_440183 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440183)
+        Me.txt_440185 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440185)
+        Me.txt_440187 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440187)
+        Me.txt_440189 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440189)
+        Me.txt_440191 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440191)
+        Me.txt_440193 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440193)
+        Me.txt_440195 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440195)
+        Me.txt_440197 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440197)
+        Me.txt_440199 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440199)
+        Me.txt_440201 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_440201)
+        Me.txt_sht_trm_intst_cn_dst_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_trm_intst_cn_dst_hly)
+        Me.txt_sht_trm_intst_cn_dst_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_trm_intst_cn_dst_hly_pst)
+        Me.txt_el_np_2_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_el_np_2_hly)
+        Me.txt_el_np_2_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_el_np_2_hly_pst)
+        Me.txt_dst_lt_lt_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dst_lt_lt_hly)
+        Me.txt_dst_lt_lt_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dst_lt_lt_hly_pst)
+        Me.txt_dst_ltv_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dst_ltv_hly)
+        Me.txt_dst_ltv_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dst_ltv_hly_pst)
+        Me.txt_cn_nn_cut_hld_bnng_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_nn_cut_hld_bnng_hly)
+        Me.txt_cn_nn_cut_hld_bnng_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_nn_cut_hld_bnng_hly_pst)
+        Me.txt_hdg_dvt_fi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_hdg_dvt_fi)
+        Me.txt_hdg_dvt_fi_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_hdg_dvt_fi_pst)
+        Me.txt_asst_hd_nn_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_asst_hd_nn_hly)
+        Me.txt_asst_hd_nn_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_asst_hd_nn_hly_pst)
+        Me.txt_othr_nn_cr_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_nn_cr_hly)
+        Me.txt_othr_nn_cr_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_nn_cr_hly_pst)
+        Me.txt_ntl_shrn_nvt_cr_dbt_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ntl_shrn_nvt_cr_dbt_hly)
+        Me.txt_ntl_shrn_nvt_cr_dbt_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ntl_shrn_nvt_cr_dbt_hly_pst)
+        Me.txt_ntd_ltd_rpy_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ntd_ltd_rpy_hly)
+        Me.txt_ntd_ltd_rpy_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ntd_ltd_rpy_hly_pst)
+        Me.txt_nt_np_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_nt_np_hly)
+        Me.txt_nt_np_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_nt_np_hly_pst)
+        Me.txt_mrrt_of_ltw_lv_emst_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_mrrt_of_ltw_lv_emst_hly)
+        Me.txt_mrrt_of_ltw_lv_emst_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_mrrt_of_ltw_lv_emst_hly_pst)
+        Me.txt_incm_td_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_incm_td_hly)
+        Me.txt_incm_td_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_incm_td_hly_pst)
+        Me.txt_dfd_pn_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dfd_pn_hly)
+        Me.txt_dfd_pn_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_dfd_pn_hly_pst)
+        Me.txt_cn_tst_emst_hyr_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_tst_emst_hyr_hly)
+        Me.txt_cn_tst_emst_hyr_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_tst_emst_hyr_hly_pst)
+        Me.txt_sht_frst_cn_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_frst_cn_hly_pst)
+        Me.txt_sht_scnd_cn_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_scnd_cn_hly_pst)
+        Me.txt_sht_thrd_cn_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_thrd_cn_hly_pst)
+        Me.txt_othr_sht_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_hly_pst)
+        Me.txt_othr_sht_bdy_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_bdy_hly_pst)
+        Me.txt_te_pcr_grp_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_te_pcr_grp_hly_pst)
+        Me.txt_ass_cn_hld_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ass_cn_hld_hly_pst)
+        Me.txt_cn_tst_dpt_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_tst_dpt_hly_pst)
+        Me.txt_cn_ast_mnl_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_ast_mnl_hly_pst)
+        Me.txt_othr_cn_mnl_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_cn_mnl_hly_pst)
+        Me.txt_cn_fch_bnk_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_fch_bnk_hly_pst)
+        Me.txt_sht_cn_dut_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_cn_dut_hly_pst)
+        Me.txt_lng_trm_dpt_hly_pst = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lng_trm_dpt_hly_pst)
+        Me.txt_frst_cn_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_frst_cn_cnt)
+        Me.txt_scnd_cn_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_scnd_cn_cnt)
+        Me.txt_thrd_cn_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_thrd_cn_cnt)
+        Me.txt_tht_sm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_tht_sm)
+        Me.txt_ass_cn_hld_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ass_cn_hld_cnt)
+        Me.txt_othr_sht_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_cnt)
+        Me.txt_othr_sht_bdy_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_bdy_cnt)
+        Me.txt_te_pcr_grp_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_te_pcr_grp_cnt)
+        Me.txt_cn_fch_bnk_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_fch_bnk_cnt)
+        Me.txt_cn_tst_dpt_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_tst_dpt_cnt)
+        Me.txt_cn_ast_mnl_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_ast_mnl_cnt)
+        Me.txt_othr_cn_mnl_cnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_cn_mnl_cnt)
+        Me.txt_lyr_lev_ik = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lyr_lev_ik)
+        Me.txt_lyr_lev_bsc_jyl = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lyr_lev_bsc_jyl)
+        Me.txt_grp2_02 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_02)
+        Me.txt_grp2_03 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_03)
+        Me.txt_grp2_sm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_sm)
+        Me.txt_grp2_07 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_07)
+        Me.txt_grp2_04 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_04)
+        Me.txt_grp2_05 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_05)
+        Me.txt_grp2_06 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_06)
+        Me.txt_grp2_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_11)
+        Me.txt_grp2_08 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_08)
+        Me.txt_grp2_09 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_09)
+        Me.txt_grp2_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_10)
+        Me.txt_grp2_13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_13)
+        Me.txt_grp2_14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_grp2_14)
+        Me.txt_sht_frst_cn_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_frst_cn_hly)
+        Me.txt_sht_scnd_cn_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_scnd_cn_hly)
+        Me.txt_sht_thrd_cn_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_thrd_cn_hly)
+        Me.txt_othr_sht_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_hly)
+        Me.txt_othr_sht_bdy_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_sht_bdy_hly)
+        Me.txt_te_pcr_grp_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_te_pcr_grp_hly)
+        Me.txt_ass_cn_hld_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ass_cn_hld_hly)
+        Me.txt_cn_tst_dpt_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_tst_dpt_hly)
+        Me.txt_cn_ast_mnl_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_ast_mnl_hly)
+        Me.txt_othr_cn_mnl_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_othr_cn_mnl_hly)
+        Me.txt_cn_fch_bnk_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_cn_fch_bnk_hly)
+        Me.txt_sht_cn_dut_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sht_cn_dut_hly)
+        Me.txt_lng_trm_dpt_hly = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lng_trm_dpt_hly)
+        Me.Txt_B22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B22)
+        Me.Txt_B23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B23)
+        Me.Txt_B24 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B24)
+        Me.Txt_B25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B25)
+        Me.Txt_B26 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B26)
+        Me.Txt_B27 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B27)
+        Me.Txt_B18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B18)
+        Me.Txt_B19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B19)
+        Me.Txt_B20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B20)
+        Me.Txt_B21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B21)
+        Me.Txt_B114 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B114)
+        Me.Txt_B46 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B46)
+        Me.Txt_B28 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B28)
+        Me.Txt_B47 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B47)
+        Me.Txt_B48 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B48)
+        Me.Txt_B32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B32)
+        Me.Txt_B49 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B49)
+        Me.Txt_B29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B29)
+        Me.Txt_B30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B30)
+        Me.Txt_B31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B31)
+        Me.Txt_B45 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B45)
+        Me.Txt_B54 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B54)
+        Me.Txt_B50 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B50)
+        Me.Txt_B55 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B55)
+        Me.Txt_B56 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B56)
+        Me.Txt_B57 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B57)
+        Me.Txt_B58 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B58)
+        Me.Txt_B59 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B59)
+        Me.Txt_B60 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B60)
+        Me.Txt_B61 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B61)
+        Me.Txt_B63 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B63)
+        Me.Txt_B64 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B64)
+        Me.Txt_B51 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B51)
+        Me.Txt_B52 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B52)
+        Me.Txt_B53 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B53)
+        Me.Txt_B62 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B62)
+        Me.Txt_B70 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B70)
+        Me.Txt_B65 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B65)
+        Me.Txt_B71 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B71)
+        Me.Txt_B72 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B72)
+        Me.Txt_B81 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B81)
+        Me.Txt_B83 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B83)
+        Me.Txt_B66 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B66)
+        Me.Txt_B67 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B67)
+        Me.Txt_B68 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B68)
+        Me.Txt_B69 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B69)
+        Me.Txt_B89 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B89)
+        Me.Txt_B84 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B84)
+        Me.Txt_B90 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B90)
+        Me.Txt_B73 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B73)
+        Me.Txt_B74 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B74)
+        Me.Txt_B75 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B75)
+        Me.Txt_B99 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B99)
+        Me.Txt_109 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_109)
+        Me.Txt_110 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_110)
+        Me.Txt_B76 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B76)
+        Me.Txt_B77 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B77)
+        Me.Txt_B78 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B78)
+        Me.Txt_B85 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B85)
+        Me.Txt_B86 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B86)
+        Me.Txt_B87 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B87)
+        Me.Txt_B88 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B88)
+        Me.Txt_B91 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B91)
+        Me.Txt_B79 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B79)
+        Me.Txt_B92 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B92)
+        Me.Txt_B117 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B117)
+        Me.Txt_B93 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B93)
+        Me.Txt_B94 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B94)
+        Me.Txt_B115 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B115)
+        Me.Txt_B116 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B116)
+        Me.Txt_B95 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B95)
+        Me.Txt_B96 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B96)
+        Me.Txt_B97 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B97)
+        Me.Txt_B98 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B98)
+        Me.Txt_B80 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B80)
+        Me.Txt_B100 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B100)
+        Me.Txt_B101 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B101)
+        Me.Txt_B102 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B102)
+        Me.Txt_B103 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B103)
+        Me.Txt_B104 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B104)
+        Me.Txt_B105 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B105)
+        Me.Txt_B106 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B106)
+        Me.Txt_B111 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B111)
+        Me.Txt_B112 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B112)
+        Me.Txt_B113 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B113)
+        Me.Txt_B107 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B107)
+        Me.Txt_B108 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_B108)
+        Me.txt_e22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e22)
+        Me.txt_e23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e23)
+        Me.txt_e24 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e24)
+        Me.txt_e25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e25)
+        Me.txt_e26 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e26)
+        Me.txt_e27 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e27)
+        Me.txt_e18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e18)
+        Me.txt_e19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e19)
+        Me.txt_e20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e20)
+        Me.txt_e21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e21)
+        Me.txt_e47 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e47)
+        Me.txt_e28 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e28)
+        Me.txt_e29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e29)
+        Me.txt_e30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e30)
+        Me.txt_e31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e31)
+        Me.txt_e45 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e45)
+        Me.txt_e89 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e89)
+        Me.txt_e88 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e88)
+        Me.txt_e32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e32)
+        Me.txt_e49 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e49)
+        Me.txt_e33 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e33)
+        Me.txt_e50 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e50)
+        Me.txt_e53 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_e53)
+        Me.wbOKeng = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.wbOKeng)
+        Me.txtRowKey14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey14)
+        Me.txtColKey4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey4)
+        Me.txtRowKey15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey15)
+        Me.txtRowKey16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey16)
+        Me.txtRowKey19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey19)
+        Me.txtRowKey17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey17)
+        Me.txtRowKey20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey20)
+        Me.txtRowKey21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey21)
+        Me.txtRowKey22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey22)
+        Me.txtColKey5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey5)
+        Me.txtRowKey23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey23)
+        Me.txtRowKey24 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey24)
+        Me.txtRowKey25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey25)
+        Me.txtRowKey26 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey26)
+        Me.txtRowKey27 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey27)
+        Me.txtRowKey28 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey28)
+        Me.txtRowKey29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey29)
+        Me.txtRowKey30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey30)
+        Me.txtRowKey31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey31)
+        Me.txtRowKey32 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey32)
+        Me.txtRowKey33 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey33)
+        Me.txtRowKey34 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey34)
+        Me.txtRowKey35 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey35)
+        Me.txtRowKey36 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey36)
+        Me.txtColKey6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey6)
+        Me.txtColKey7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey7)
+        Me.txtRowKey37 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey37)
+        Me.txtColKey8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey8)
+        Me.txtRowKey38 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey38)
+        Me.txtColKey9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey9)
+        Me.txtRowKey39 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey39)
+        Me.txtRowKey40 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey40)
+        Me.txtColKey10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey10)
+        Me.txtColKey11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey11)
+        Me.txtColKey12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey12)
+        Me.txtRowKey41 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey41)
+        Me.txtColKey13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey13)
+        Me.txtColKey14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey14)
+        Me.txtColKey15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey15)
+        Me.txtRowKey1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey1)
+        Me.txtColKey16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey16)
+        Me.txtColKey17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey17)
+        Me.txtColKey18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey18)
+        Me.txtColKey19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey19)
+        Me.txtColKey20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey20)
+        Me.txtColKey21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey21)
+        Me.txtColKey22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey22)
+        Me.txtColKey23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey23)
+        Me.txtRowKey2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey2)
+        Me.txtRowKey42 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey42)
+        Me.txtRowKey43 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey43)
+        Me.txtRowKey44 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey44)
+        Me.txtRowKey45 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey45)
+        Me.txtRowKey46 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey46)
+        Me.txtRowKey3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey3)
+        Me.txtColKey1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey1)
+        Me.txtRowKey4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey4)
+        Me.txtRowKey5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey5)
+        Me.txtRowKey6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey6)
+        Me.txtRowKey7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey7)
+        Me.txtRowKey8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey8)
+        Me.txtRowKey9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey9)
+        Me.txtRowKey10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey10)
+        Me.txtRowKey11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey11)
+        Me.txtRowKey12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey12)
+        Me.txtRowKey13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey13)
+        Me.txtColKey2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey2)
+        Me.txtColKey3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtColKey3)
+        Me.txtRowKey18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRowKey18)
+        Me.TB_4352 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4352)
+        Me.TB_4353 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4353)
+        Me.TB_4354 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4354)
+        Me.TB_4276 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4276)
+        Me.TB_445 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_445)
+        Me.TB_410 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_410)
+        Me.TB_415 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_415)
+        Me.TB_400 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_400)
+        Me.TB_405 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_405)
+        Me.TB_420 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_420)
+        Me.TB_4101 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4101)
+        Me.TB_425 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_425)
+        Me.TB_4102 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_4102)
+        Me.TB_430 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_430)
+        Me.TB_435 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_435)
+        Me.TB_440 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_440)
+        Me.TB_449 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TB_449)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txtOtherHolding03_twe As WebControl.WebTextBox
@@ -2641,4 +3493,430 @@ Partial Class Frm_ShareHolding
     Friend WithEvents lbl_ShareCol2 As System.Windows.Forms.Label
     Friend WithEvents lbl_ShareCol3 As System.Windows.Forms.Label
     Friend WithEvents lbl_ShareRow16 As System.Windows.Forms.Label
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_FirmLLP As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_Others1 As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_Subsidiary As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_LLP As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_IndividualHUF As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_InCorpBody As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_UnderUniv As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_Directors As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_ExpPeronCom As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_NRIForeign As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_NRINonRepat As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_BVPs As WebControl.WebTextBox
+    Friend WithEvents TB_ROC_PromoterNS1_Previous_Total As WebControl.WebTextBox
+    Friend WithEvents TB_CH_SubCommon_TS_Previous_Promoters As WebControl.WebTextBox
+    Friend WithEvents TB_CH_Privilege_TotalShareholder_Previous_Subsidiary As WebControl.WebTextBox
+    Friend WithEvents TB_CH_Privilege_TotalShareholder_Previous_Others As WebControl.WebTextBox
+    Friend WithEvents TB_CH_SubCommon_TS_Previous_Total As WebControl.WebTextBox
+    Friend WithEvents __na12871fee210fb8619291eae As WebControl.WebTextBox
+    Friend WithEvents __n7a45afc107896daa762b4939 As WebControl.WebTextBox
+    Friend WithEvents __na784a056866de4b77e188393 As WebControl.WebTextBox
+    Friend WithEvents __n6bd92ceb13f2f8646af0b964 As WebControl.WebTextBox
+    Friend WithEvents __nfd43c46a32827174ded67c66 As WebControl.WebTextBox
+    Friend WithEvents __nd6eb61185349af5834ca3f40 As WebControl.WebTextBox
+    Friend WithEvents __ne3e334b9572c1ffaa6f92aee As WebControl.WebTextBox
+    Friend WithEvents __n01570302732b5458e82bf2b3 As WebControl.WebTextBox
+    Friend WithEvents __nebf16fe7c400f116de46b932 As WebControl.WebTextBox
+    Friend WithEvents __nbe626255b985e345f5d5e023 As WebControl.WebTextBox
+    Friend WithEvents __n94b6d7efebcc0a9b91c8b7d4 As WebControl.WebTextBox
+    Friend WithEvents __n71e44ad13a62c1ea8c843189 As WebControl.WebTextBox
+    Friend WithEvents __n864eaceabbeec03b16ec5ee4 As WebControl.WebTextBox
+    Friend WithEvents __n59de9659aa68ef0274f5b310 As WebControl.WebTextBox
+    Friend WithEvents __n373f49926f195fbfd091394b As WebControl.WebTextBox
+    Friend WithEvents __n1e2eadba7fb98449151906ce As WebControl.WebTextBox
+    Friend WithEvents __n3e60aa79a49adc360cb6fd1b As WebControl.WebTextBox
+    Friend WithEvents __n128989930f03905ed4506023 As WebControl.WebTextBox
+    Friend WithEvents __n6f8fa5feb9d88713c8bae7c3 As WebControl.WebTextBox
+    Friend WithEvents __n6d7b54f0ec7443b5090dc85a As WebControl.WebTextBox
+    Friend WithEvents __nd7b7af63870551553faf46d2 As WebControl.WebTextBox
+    Friend WithEvents __nd8f68e8a6cc3911d489ff301 As WebControl.WebTextBox
+    Friend WithEvents __n0473cd25797cf73bdd04c61a As WebControl.WebTextBox
+    Friend WithEvents __n817a8eb3e78d86de4f46ae08 As WebControl.WebTextBox
+    Friend WithEvents __n216aad30ea7f64d1050f8268 As WebControl.WebTextBox
+    Friend WithEvents __ne0c06eba2f471b2fd8b6b4c8 As WebControl.WebTextBox
+    Friend WithEvents __nd5ed949ae07bd0a886af07b6 As WebControl.WebTextBox
+    Friend WithEvents __n4fa6a745891da8c465f62189 As WebControl.WebTextBox
+    Friend WithEvents __ne8822f532ae9349b2b5743c4 As WebControl.WebTextBox
+    Friend WithEvents __n51b05cecae8a29507731d305 As WebControl.WebTextBox
+    Friend WithEvents __n34a6d9e79e0e668b4d0283fa As WebControl.WebTextBox
+    Friend WithEvents __nea46a36dd6711d4b9757a4a3 As WebControl.WebTextBox
+    Friend WithEvents __nc1d6126f82e0c9693fa673c4 As WebControl.WebTextBox
+    Friend WithEvents __n73907589101a7e8ab83178e7 As WebControl.WebTextBox
+    Friend WithEvents __nb80d00ff2021d295c1d7ac48 As WebControl.WebTextBox
+    Friend WithEvents __nc2af9027bdd4ca217729bb92 As WebControl.WebTextBox
+    Friend WithEvents __nf14d0b72b8bd9edd441c881b As WebControl.WebTextBox
+    Friend WithEvents __n7d773ae93d86b415303e01dd As WebControl.WebTextBox
+    Friend WithEvents __n31609426297325bdb28c86ab As WebControl.WebTextBox
+    Friend WithEvents __n170f7f9197ab92fa15a0a1ab As WebControl.WebTextBox
+    Friend WithEvents __ne492ba2583428d98c712a540 As WebControl.WebTextBox
+    Friend WithEvents __nc34a0b4e6f1297c63e046fcd As WebControl.WebTextBox
+    Friend WithEvents __n372e4987009545e435e6f1e8 As WebControl.WebTextBox
+    Friend WithEvents __n13e645db6ab5483ac7a1529f As WebControl.WebTextBox
+    Friend WithEvents __n323b730f87b4e7cc0948351a As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total1NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal1 As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total2BP As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal2 As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total4NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total5NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total6BP As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total7CP As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total8CP As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal8 As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_Total9CP As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal9 As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal5HD As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total3NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total4NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total1NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total2NoClm As WebControl.WebTextBox
+    Friend WithEvents txt_Col2_GrandTotal3Total As WebControl.WebTextBox
+    Friend WithEvents txt_Col3_GrandTotal1 As WebControl.WebTextBox
+    Friend WithEvents txt_Col3_GrandTotal2 As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total1BP As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total1CP As WebControl.WebTextBox
+    Friend WithEvents txt_Col1_Total1HD As WebControl.WebTextBox
+    Friend WithEvents tabAdditionalItems As System.Windows.Forms.TabControl
+    Friend WithEvents txtsajprevtot As WebControl.WebTextBox
+    Friend WithEvents txtsAJ6S_tot As WebControl.WebTextBox
+    Friend WithEvents txtsAJpresa6_tot As WebControl.WebTextBox
+    Friend WithEvents txt_441258 As WebControl.WebTextBox
+    Friend WithEvents txt_440203 As WebControl.WebTextBox
+    Friend WithEvents txt_441259 As WebControl.WebTextBox
+    Friend WithEvents txt_440205 As WebControl.WebTextBox
+    Friend WithEvents txt_441260 As WebControl.WebTextBox
+    Friend WithEvents txt_440207 As WebControl.WebTextBox
+    Friend WithEvents txt_441261 As WebControl.WebTextBox
+    Friend WithEvents txt_441262 As WebControl.WebTextBox
+    Friend WithEvents txt_440211 As WebControl.WebTextBox
+    Friend WithEvents txt_441263 As WebControl.WebTextBox
+    Friend WithEvents txt_440213 As WebControl.WebTextBox
+    Friend WithEvents txt_441264 As WebControl.WebTextBox
+    Friend WithEvents txt_440215 As WebControl.WebTextBox
+    Friend WithEvents txt_441265 As WebControl.WebTextBox
+    Friend WithEvents txt_440217 As WebControl.WebTextBox
+    Friend WithEvents txt_441266 As WebControl.WebTextBox
+    Friend WithEvents txt_440219 As WebControl.WebTextBox
+    Friend WithEvents txt_441267 As WebControl.WebTextBox
+    Friend WithEvents txt_440221 As WebControl.WebTextBox
+    Friend WithEvents txt_441268 As WebControl.WebTextBox
+    Friend WithEvents txt_440223 As WebControl.WebTextBox
+    Friend WithEvents txt_441269 As WebControl.WebTextBox
+    Friend WithEvents txt_440225 As WebControl.WebTextBox
+    Friend WithEvents txt_441270 As WebControl.WebTextBox
+    Friend WithEvents txt_440227 As WebControl.WebTextBox
+    Friend WithEvents txt_441271 As WebControl.WebTextBox
+    Friend WithEvents txt_440229 As WebControl.WebTextBox
+    Friend WithEvents txt_441272 As WebControl.WebTextBox
+    Friend WithEvents txt_440231 As WebControl.WebTextBox
+    Friend WithEvents txt_441273 As WebControl.WebTextBox
+    Friend WithEvents txt_440233 As WebControl.WebTextBox
+    Friend WithEvents txt_441274 As WebControl.WebTextBox
+    Friend WithEvents txt_440235 As WebControl.WebTextBox
+    Friend WithEvents txt_441275 As WebControl.WebTextBox
+    Friend WithEvents txt_440237 As WebControl.WebTextBox
+    Friend WithEvents txt_441276 As WebControl.WebTextBox
+    Friend WithEvents txt_441239 As WebControl.WebTextBox
+    Friend WithEvents txt_441244 As WebControl.WebTextBox
+    Friend WithEvents txt_441249 As WebControl.WebTextBox
+    Friend WithEvents txt_441250 As WebControl.WebTextBox
+    Friend WithEvents txt_441251 As WebControl.WebTextBox
+    Friend WithEvents txt_441252 As WebControl.WebTextBox
+    Friend WithEvents txt_441253 As WebControl.WebTextBox
+    Friend WithEvents txt_441254 As WebControl.WebTextBox
+    Friend WithEvents txt_441255 As WebControl.WebTextBox
+    Friend WithEvents txt_441256 As WebControl.WebTextBox
+    Friend WithEvents txt_441257 As WebControl.WebTextBox
+    Friend WithEvents txt_440183 As WebControl.WebTextBox
+    Friend WithEvents txt_440185 As WebControl.WebTextBox
+    Friend WithEvents txt_440187 As WebControl.WebTextBox
+    Friend WithEvents txt_440189 As WebControl.WebTextBox
+    Friend WithEvents txt_440191 As WebControl.WebTextBox
+    Friend WithEvents txt_440193 As WebControl.WebTextBox
+    Friend WithEvents txt_440195 As WebControl.WebTextBox
+    Friend WithEvents txt_440197 As WebControl.WebTextBox
+    Friend WithEvents txt_440199 As WebControl.WebTextBox
+    Friend WithEvents txt_440201 As WebControl.WebTextBox
+    Friend WithEvents txt_sht_trm_intst_cn_dst_hly As WebControl.WebTextBox
+    Friend WithEvents txt_sht_trm_intst_cn_dst_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_el_np_2_hly As WebControl.WebTextBox
+    Friend WithEvents txt_el_np_2_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_dst_lt_lt_hly As WebControl.WebTextBox
+    Friend WithEvents txt_dst_lt_lt_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_dst_ltv_hly As WebControl.WebTextBox
+    Friend WithEvents txt_dst_ltv_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_cn_nn_cut_hld_bnng_hly As WebControl.WebTextBox
+    Friend WithEvents txt_cn_nn_cut_hld_bnng_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_hdg_dvt_fi As WebControl.WebTextBox
+    Friend WithEvents txt_hdg_dvt_fi_pst As WebControl.WebTextBox
+    Friend WithEvents txt_asst_hd_nn_hly As WebControl.WebTextBox
+    Friend WithEvents txt_asst_hd_nn_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_othr_nn_cr_hly As WebControl.WebTextBox
+    Friend WithEvents txt_othr_nn_cr_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_ntl_shrn_nvt_cr_dbt_hly As WebControl.WebTextBox
+    Friend WithEvents txt_ntl_shrn_nvt_cr_dbt_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_ntd_ltd_rpy_hly As WebControl.WebTextBox
+    Friend WithEvents txt_ntd_ltd_rpy_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_nt_np_hly As WebControl.WebTextBox
+    Friend WithEvents txt_nt_np_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_mrrt_of_ltw_lv_emst_hly As WebControl.WebTextBox
+    Friend WithEvents txt_mrrt_of_ltw_lv_emst_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_incm_td_hly As WebControl.WebTextBox
+    Friend WithEvents txt_incm_td_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_dfd_pn_hly As WebControl.WebTextBox
+    Friend WithEvents txt_dfd_pn_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_cn_tst_emst_hyr_hly As WebControl.WebTextBox
+    Friend WithEvents txt_cn_tst_emst_hyr_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_sht_frst_cn_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_sht_scnd_cn_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_sht_thrd_cn_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_bdy_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_te_pcr_grp_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_ass_cn_hld_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_cn_tst_dpt_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_cn_ast_mnl_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_othr_cn_mnl_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_cn_fch_bnk_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_sht_cn_dut_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_lng_trm_dpt_hly_pst As WebControl.WebTextBox
+    Friend WithEvents txt_frst_cn_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_scnd_cn_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_thrd_cn_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_tht_sm As WebControl.WebTextBox
+    Friend WithEvents txt_ass_cn_hld_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_bdy_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_te_pcr_grp_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_cn_fch_bnk_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_cn_tst_dpt_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_cn_ast_mnl_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_othr_cn_mnl_cnt As WebControl.WebTextBox
+    Friend WithEvents txt_lyr_lev_ik As WebControl.WebTextBox
+    Friend WithEvents txt_lyr_lev_bsc_jyl As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_02 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_03 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_sm As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_07 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_04 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_05 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_06 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_11 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_08 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_09 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_10 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_13 As WebControl.WebTextBox
+    Friend WithEvents txt_grp2_14 As WebControl.WebTextBox
+    Friend WithEvents txt_sht_frst_cn_hly As WebControl.WebTextBox
+    Friend WithEvents txt_sht_scnd_cn_hly As WebControl.WebTextBox
+    Friend WithEvents txt_sht_thrd_cn_hly As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_hly As WebControl.WebTextBox
+    Friend WithEvents txt_othr_sht_bdy_hly As WebControl.WebTextBox
+    Friend WithEvents txt_te_pcr_grp_hly As WebControl.WebTextBox
+    Friend WithEvents txt_ass_cn_hld_hly As WebControl.WebTextBox
+    Friend WithEvents txt_cn_tst_dpt_hly As WebControl.WebTextBox
+    Friend WithEvents txt_cn_ast_mnl_hly As WebControl.WebTextBox
+    Friend WithEvents txt_othr_cn_mnl_hly As WebControl.WebTextBox
+    Friend WithEvents txt_cn_fch_bnk_hly As WebControl.WebTextBox
+    Friend WithEvents txt_sht_cn_dut_hly As WebControl.WebTextBox
+    Friend WithEvents txt_lng_trm_dpt_hly As WebControl.WebTextBox
+    Friend WithEvents Txt_B22 As WebControl.WebTextBox
+    Friend WithEvents Txt_B23 As WebControl.WebTextBox
+    Friend WithEvents Txt_B24 As WebControl.WebTextBox
+    Friend WithEvents Txt_B25 As WebControl.WebTextBox
+    Friend WithEvents Txt_B26 As WebControl.WebTextBox
+    Friend WithEvents Txt_B27 As WebControl.WebTextBox
+    Friend WithEvents Txt_B18 As WebControl.WebTextBox
+    Friend WithEvents Txt_B19 As WebControl.WebTextBox
+    Friend WithEvents Txt_B20 As WebControl.WebTextBox
+    Friend WithEvents Txt_B21 As WebControl.WebTextBox
+    Friend WithEvents Txt_B114 As WebControl.WebTextBox
+    Friend WithEvents Txt_B46 As WebControl.WebTextBox
+    Friend WithEvents Txt_B28 As WebControl.WebTextBox
+    Friend WithEvents Txt_B47 As WebControl.WebTextBox
+    Friend WithEvents Txt_B48 As WebControl.WebTextBox
+    Friend WithEvents Txt_B32 As WebControl.WebTextBox
+    Friend WithEvents Txt_B49 As WebControl.WebTextBox
+    Friend WithEvents Txt_B29 As WebControl.WebTextBox
+    Friend WithEvents Txt_B30 As WebControl.WebTextBox
+    Friend WithEvents Txt_B31 As WebControl.WebTextBox
+    Friend WithEvents Txt_B45 As WebControl.WebTextBox
+    Friend WithEvents Txt_B54 As WebControl.WebTextBox
+    Friend WithEvents Txt_B50 As WebControl.WebTextBox
+    Friend WithEvents Txt_B55 As WebControl.WebTextBox
+    Friend WithEvents Txt_B56 As WebControl.WebTextBox
+    Friend WithEvents Txt_B57 As WebControl.WebTextBox
+    Friend WithEvents Txt_B58 As WebControl.WebTextBox
+    Friend WithEvents Txt_B59 As WebControl.WebTextBox
+    Friend WithEvents Txt_B60 As WebControl.WebTextBox
+    Friend WithEvents Txt_B61 As WebControl.WebTextBox
+    Friend WithEvents Txt_B63 As WebControl.WebTextBox
+    Friend WithEvents Txt_B64 As WebControl.WebTextBox
+    Friend WithEvents Txt_B51 As WebControl.WebTextBox
+    Friend WithEvents Txt_B52 As WebControl.WebTextBox
+    Friend WithEvents Txt_B53 As WebControl.WebTextBox
+    Friend WithEvents Txt_B62 As WebControl.WebTextBox
+    Friend WithEvents Txt_B70 As WebControl.WebTextBox
+    Friend WithEvents Txt_B65 As WebControl.WebTextBox
+    Friend WithEvents Txt_B71 As WebControl.WebTextBox
+    Friend WithEvents Txt_B72 As WebControl.WebTextBox
+    Friend WithEvents Txt_B81 As WebControl.WebTextBox
+    Friend WithEvents Txt_B83 As WebControl.WebTextBox
+    Friend WithEvents Txt_B66 As WebControl.WebTextBox
+    Friend WithEvents Txt_B67 As WebControl.WebTextBox
+    Friend WithEvents Txt_B68 As WebControl.WebTextBox
+    Friend WithEvents Txt_B69 As WebControl.WebTextBox
+    Friend WithEvents Txt_B89 As WebControl.WebTextBox
+    Friend WithEvents Txt_B84 As WebControl.WebTextBox
+    Friend WithEvents Txt_B90 As WebControl.WebTextBox
+    Friend WithEvents Txt_B73 As WebControl.WebTextBox
+    Friend WithEvents Txt_B74 As WebControl.WebTextBox
+    Friend WithEvents Txt_B75 As WebControl.WebTextBox
+    Friend WithEvents Txt_B99 As WebControl.WebTextBox
+    Friend WithEvents Txt_109 As WebControl.WebTextBox
+    Friend WithEvents Txt_110 As WebControl.WebTextBox
+    Friend WithEvents Txt_B76 As WebControl.WebTextBox
+    Friend WithEvents Txt_B77 As WebControl.WebTextBox
+    Friend WithEvents Txt_B78 As WebControl.WebTextBox
+    Friend WithEvents Txt_B85 As WebControl.WebTextBox
+    Friend WithEvents Txt_B86 As WebControl.WebTextBox
+    Friend WithEvents Txt_B87 As WebControl.WebTextBox
+    Friend WithEvents Txt_B88 As WebControl.WebTextBox
+    Friend WithEvents Txt_B91 As WebControl.WebTextBox
+    Friend WithEvents Txt_B79 As WebControl.WebTextBox
+    Friend WithEvents Txt_B92 As WebControl.WebTextBox
+    Friend WithEvents Txt_B117 As WebControl.WebTextBox
+    Friend WithEvents Txt_B93 As WebControl.WebTextBox
+    Friend WithEvents Txt_B94 As WebControl.WebTextBox
+    Friend WithEvents Txt_B115 As WebControl.WebTextBox
+    Friend WithEvents Txt_B116 As WebControl.WebTextBox
+    Friend WithEvents Txt_B95 As WebControl.WebTextBox
+    Friend WithEvents Txt_B96 As WebControl.WebTextBox
+    Friend WithEvents Txt_B97 As WebControl.WebTextBox
+    Friend WithEvents Txt_B98 As WebControl.WebTextBox
+    Friend WithEvents Txt_B80 As WebControl.WebTextBox
+    Friend WithEvents Txt_B100 As WebControl.WebTextBox
+    Friend WithEvents Txt_B101 As WebControl.WebTextBox
+    Friend WithEvents Txt_B102 As WebControl.WebTextBox
+    Friend WithEvents Txt_B103 As WebControl.WebTextBox
+    Friend WithEvents Txt_B104 As WebControl.WebTextBox
+    Friend WithEvents Txt_B105 As WebControl.WebTextBox
+    Friend WithEvents Txt_B106 As WebControl.WebTextBox
+    Friend WithEvents Txt_B111 As WebControl.WebTextBox
+    Friend WithEvents Txt_B112 As WebControl.WebTextBox
+    Friend WithEvents Txt_B113 As WebControl.WebTextBox
+    Friend WithEvents Txt_B107 As WebControl.WebTextBox
+    Friend WithEvents Txt_B108 As WebControl.WebTextBox
+    Friend WithEvents txt_e22 As WebControl.WebTextBox
+    Friend WithEvents txt_e23 As WebControl.WebTextBox
+    Friend WithEvents txt_e24 As WebControl.WebTextBox
+    Friend WithEvents txt_e25 As WebControl.WebTextBox
+    Friend WithEvents txt_e26 As WebControl.WebTextBox
+    Friend WithEvents txt_e27 As WebControl.WebTextBox
+    Friend WithEvents txt_e18 As WebControl.WebTextBox
+    Friend WithEvents txt_e19 As WebControl.WebTextBox
+    Friend WithEvents txt_e20 As WebControl.WebTextBox
+    Friend WithEvents txt_e21 As WebControl.WebTextBox
+    Friend WithEvents txt_e47 As WebControl.WebTextBox
+    Friend WithEvents txt_e28 As WebControl.WebTextBox
+    Friend WithEvents txt_e29 As WebControl.WebTextBox
+    Friend WithEvents txt_e30 As WebControl.WebTextBox
+    Friend WithEvents txt_e31 As WebControl.WebTextBox
+    Friend WithEvents txt_e45 As WebControl.WebTextBox
+    Friend WithEvents txt_e89 As WebControl.WebTextBox
+    Friend WithEvents txt_e88 As WebControl.WebTextBox
+    Friend WithEvents txt_e32 As WebControl.WebTextBox
+    Friend WithEvents txt_e49 As WebControl.WebTextBox
+    Friend WithEvents txt_e33 As WebControl.WebTextBox
+    Friend WithEvents txt_e50 As WebControl.WebTextBox
+    Friend WithEvents txt_e53 As WebControl.WebTextBox
+    Friend WithEvents wbOKeng As AxOWC11.AxSpreadsheet
+    Friend WithEvents txtRowKey14 As WebControl.WebTextBox
+    Friend WithEvents txtColKey4 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey15 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey16 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey19 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey17 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey20 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey21 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey22 As WebControl.WebTextBox
+    Friend WithEvents txtColKey5 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey23 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey24 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey25 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey26 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey27 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey28 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey29 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey30 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey31 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey32 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey33 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey34 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey35 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey36 As WebControl.WebTextBox
+    Friend WithEvents txtColKey6 As WebControl.WebTextBox
+    Friend WithEvents txtColKey7 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey37 As WebControl.WebTextBox
+    Friend WithEvents txtColKey8 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey38 As WebControl.WebTextBox
+    Friend WithEvents txtColKey9 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey39 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey40 As WebControl.WebTextBox
+    Friend WithEvents txtColKey10 As WebControl.WebTextBox
+    Friend WithEvents txtColKey11 As WebControl.WebTextBox
+    Friend WithEvents txtColKey12 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey41 As WebControl.WebTextBox
+    Friend WithEvents txtColKey13 As WebControl.WebTextBox
+    Friend WithEvents txtColKey14 As WebControl.WebTextBox
+    Friend WithEvents txtColKey15 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey1 As WebControl.WebTextBox
+    Friend WithEvents txtColKey16 As WebControl.WebTextBox
+    Friend WithEvents txtColKey17 As WebControl.WebTextBox
+    Friend WithEvents txtColKey18 As WebControl.WebTextBox
+    Friend WithEvents txtColKey19 As WebControl.WebTextBox
+    Friend WithEvents txtColKey20 As WebControl.WebTextBox
+    Friend WithEvents txtColKey21 As WebControl.WebTextBox
+    Friend WithEvents txtColKey22 As WebControl.WebTextBox
+    Friend WithEvents txtColKey23 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey2 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey42 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey43 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey44 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey45 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey46 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey3 As WebControl.WebTextBox
+    Friend WithEvents txtColKey1 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey4 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey5 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey6 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey7 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey8 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey9 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey10 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey11 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey12 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey13 As WebControl.WebTextBox
+    Friend WithEvents txtColKey2 As WebControl.WebTextBox
+    Friend WithEvents txtColKey3 As WebControl.WebTextBox
+    Friend WithEvents txtRowKey18 As WebControl.WebTextBox
+    Friend WithEvents TB_4352 As WebControl.WebTextBox
+    Friend WithEvents TB_4353 As WebControl.WebTextBox
+    Friend WithEvents TB_4354 As WebControl.WebTextBox
+    Friend WithEvents TB_4276 As WebControl.WebTextBox
+    Friend WithEvents TB_445 As WebControl.WebTextBox
+    Friend WithEvents TB_410 As WebControl.WebTextBox
+    Friend WithEvents TB_415 As WebControl.WebTextBox
+    Friend WithEvents TB_400 As WebControl.WebTextBox
+    Friend WithEvents TB_405 As WebControl.WebTextBox
+    Friend WithEvents TB_420 As WebControl.WebTextBox
+    Friend WithEvents TB_4101 As WebControl.WebTextBox
+    Friend WithEvents TB_425 As WebControl.WebTextBox
+    Friend WithEvents TB_4102 As WebControl.WebTextBox
+    Friend WithEvents TB_430 As WebControl.WebTextBox
+    Friend WithEvents TB_435 As WebControl.WebTextBox
+    Friend WithEvents TB_440 As WebControl.WebTextBox
+    Friend WithEvents TB_449 As WebControl.WebTextBox
 End Class

@@ -1854,6 +1854,466 @@ Partial Class Frm_Share_Capital
         Me.Controls.Add(Me.sptable)
         Me.tab = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tab)
+        Me.tbxPaidUpCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxPaidUpCapital)
+        Me.tbxincreasereduce = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxincreasereduce)
+        Me.tbxend = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxend)
+        Me.tbxpreviousquarterend = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxpreviousquarterend)
+        Me.tbxRegisterdPaidUpCapital_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxRegisterdPaidUpCapital_Total)
+        Me.tbxDifferenceShareMore = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxDifferenceShareMore)
+        Me.tbx_RevaluationSurplusGains_share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbx_RevaluationSurplusGains_share)
+        Me.tbxCurrencyDifference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxCurrencyDifference)
+        Me.tbxOtherInternalBudget = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxOtherInternalBudget)
+        Me.tbxProfitCurrentYearUnallocated = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxProfitCurrentYearUnallocated)
+        Me.tbxProfitPreviousYearUnallocated = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxProfitPreviousYearUnallocated)
+        Me.tbxRegisterdPaidUpCapital_Share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxRegisterdPaidUpCapital_Share)
+        Me.tbxRegisterdPaidUpCapital_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxRegisterdPaidUpCapital_Value)
+        Me.tbxRegisterdPaidUpCapital_Premium = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxRegisterdPaidUpCapital_Premium)
+        Me.tbxAfter = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxAfter)
+        Me.Lbl_Row6 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row6)
+        Me.Lbl_Col1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Col1)
+        Me.Lbl_Row7 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row7)
+        Me.Txt_R7C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R7C1)
+        Me.Lbl_Row8 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row8)
+        Me.Txt_R8C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R8C1)
+        Me.Lbl_Row9 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row9)
+        Me.Txt_R9C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R9C1)
+        Me.Lbl_Row10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row10)
+        Me.Txt_R10C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R10C1)
+        Me.Lbl_Row1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row1)
+        Me.Lbl_Col2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Col2)
+        Me.Txt_R1C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R1C2)
+        Me.Lbl_Row2 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row2)
+        Me.Lbl_Row3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row3)
+        Me.Txt_R3C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R3C2)
+        Me.Lbl_Row4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row4)
+        Me.Txt_R4C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R4C2)
+        Me.Lbl_Row5 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row5)
+        Me.Txt_R5C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R5C2)
+        Me.Txt_R7C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R7C2)
+        Me.Txt_R8C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R8C2)
+        Me.Txt_R9C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R9C2)
+        Me.Txt_R10C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R10C2)
+        Me.Lbl_Col3 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Col3)
+        Me.Txt_R1C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R1C3)
+        Me.Txt_R3C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R3C3)
+        Me.Txt_R4C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R4C3)
+        Me.Txt_R5C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R5C3)
+        Me.Txt_R7C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R7C3)
+        Me.Txt_R8C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R8C3)
+        Me.Txt_R9C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R9C3)
+        Me.Txt_R10C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R10C3)
+        Me.Lbl_Col4 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Col4)
+        Me.Lbl_Row11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Lbl_Row11)
+        Me.Txt_R11C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R11C1)
+        Me.Txt_R11C2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R11C2)
+        Me.Txt_R11C3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R11C3)
+        Me.Txt_R5C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R5C1)
+        Me.Txt_R1C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R1C1)
+        Me.Txt_R3C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R3C1)
+        Me.Txt_R4C1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_R4C1)
+        Me.Txt_Formname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_Formname)
+        Me.Txt_Accode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_Accode)
+        Me.GetTextBox_Azioni_Avente_Valore_Nominale_Inespresso = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GetTextBox_Azioni_Avente_Valore_Nominale_Inespresso)
+        Me.GetTextBox_Buchi_Azioni_Aumento_Previsto = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.GetTextBox_Buchi_Azioni_Aumento_Previsto)
+        Me.S33m10_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S33m10_Txt_1)
+        Me.S33m11_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S33m11_Txt_1)
+        Me.S33m2_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S33m2_Txt_1)
+        Me.S33m1_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S33m1_Txt_1)
+        Me.S17m2_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S17m2_Txt_1)
+        Me.S17m3_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S17m3_Txt_1)
+        Me.S1sp9m1_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S1sp9m1_Txt_1)
+        Me.S17m4_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S17m4_Txt_1)
+        Me.S1sp8m1_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S1sp8m1_Txt_1)
+        Me.S35m1_Txt_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.S35m1_Txt_1)
+        Me.__ned84881810218c8698a054fd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ned84881810218c8698a054fd)
+        Me.__ne4c4dc8820db4972223043f6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne4c4dc8820db4972223043f6)
+        Me.__n47f844a39ac23142445523cb = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n47f844a39ac23142445523cb)
+        Me.__n7a4f21b2c6b9c69afb76b227 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7a4f21b2c6b9c69afb76b227)
+        Me.__ncf13d96a83a46484f881f389 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ncf13d96a83a46484f881f389)
+        Me.__n1b660866f12d0bbf96a8dbde = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1b660866f12d0bbf96a8dbde)
+        Me.__n8d5e7ecfce08e1f05caf21a2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n8d5e7ecfce08e1f05caf21a2)
+        Me.__n0d8956e2d0bb1d75564b4539 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n0d8956e2d0bb1d75564b4539)
+        Me.__nfd43c46a32827174ded67c66 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nfd43c46a32827174ded67c66)
+        Me.CBring_forward_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CBring_forward_TextBox)
+        Me.CLong_dated_shares_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CLong_dated_shares_TextBox)
+        Me.CLong_dated_loan_stock_TextBox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CLong_dated_loan_stock_TextBox)
+        Me.tbxCamp101 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbxCamp101)
+        Me.ctextbox_Reset82 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ctextbox_Reset82)
+        Me.__nf2a8f5a7237bff17cfc695b8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf2a8f5a7237bff17cfc695b8)
+        Me.__n1627792883c540a7940bb400 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1627792883c540a7940bb400)
+        Me.__n7bff368f1e75148da4270692 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7bff368f1e75148da4270692)
+        Me.__n557c754d26e2667287367a85 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n557c754d26e2667287367a85)
+        Me.__n73907589101a7e8ab83178e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n73907589101a7e8ab83178e7)
+        Me.__n52ea4c3bb569c1f05997042a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n52ea4c3bb569c1f05997042a)
+        Me.__n42809720add7c9285d851b6b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n42809720add7c9285d851b6b)
+        Me.__n064b59039fc2d97b04d82933 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n064b59039fc2d97b04d82933)
+        Me.__n320e5e302b7c4c1bca978524 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n320e5e302b7c4c1bca978524)
+        Me.__n19e3cd7e6f87199d50a61a6f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n19e3cd7e6f87199d50a61a6f)
+        Me.chktest = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.chktest)
+        Me.tbCodeInterneVal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbCodeInterneVal)
+        Me.btSearchAddUpdAndr = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btSearchAddUpdAndr)
+        Me.btSearchModifierAndr = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btSearchModifierAndr)
+        Me.txtS_k = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_k)
+        Me.btEnrSearchAndr = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btEnrSearchAndr)
+        Me.txtS_e = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_e)
+        Me.txtS_f = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_f)
+        Me.txtS_g = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_g)
+        Me.txtS_h = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_h)
+        Me.txtS_i = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_i)
+        Me.txtS_j = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_j)
+        Me.txtS_l = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_l)
+        Me.txtS_m = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_m)
+        Me.txtS_n = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_n)
+        Me.txtS_o = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_o)
+        Me.txtS_b = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_b)
+        Me.txtS_c = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_c)
+        Me.txtS_d = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_d)
+        Me.txtS_z = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtS_z)
+        Me.DGV_Details_Of_Share_Capital = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGV_Details_Of_Share_Capital)
+        Me.DGV_Details_Of_Increase_Of_Share_Capital = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGV_Details_Of_Increase_Of_Share_Capital)
+        Me.txtD1_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtD1_9)
+        Me.txtD1_10 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtD1_10)
+        Me.txtE1_19 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_19)
+        Me.txtE_19 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_19)
+        Me.txtE1_20 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_20)
+        Me.txtE1_21 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_21)
+        Me.txtF1_20 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_20)
+        Me.txtE1_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_22)
+        Me.txtG1_20 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_20)
+        Me.txtE_21 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_21)
+        Me.txtF1_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_22)
+        Me.txtG1_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_22)
+        Me.txtE01_3 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE01_3)
+        Me.txtE1_23 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_23)
+        Me.txtF1_23 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_23)
+        Me.txtG1_23 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_23)
+        Me.txtE01_4 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE01_4)
+        Me.txtE1_24 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_24)
+        Me.txtF1_24 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_24)
+        Me.txtG1_24 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_24)
+        Me.txtH1_24 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_24)
+        Me.txtE01_5 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE01_5)
+        Me.txtE1_25 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE1_25)
+        Me.txtF1_25 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_25)
+        Me.txtG1_25 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_25)
+        Me.txtH1_25 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_25)
+        Me.txtF1_19 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_19)
+        Me.txtF_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_8)
+        Me.txtF1_21 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_21)
+        Me.txtF02_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF02_6)
+        Me.txtF1_39 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF1_39)
+        Me.txtF02_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF02_7)
+        Me.txtF022_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF022_6)
+        Me.txtF022_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF022_7)
+        Me.txtG1_21 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG1_21)
+        Me.txtH1_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_22)
+        Me.txtH1_23 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_23)
+        Me.txtE_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_22)
+        Me.txtI1_20 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI1_20)
+        Me.txtH1_21 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_21)
+        Me.txtI1_22 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI1_22)
+        Me.txtE_23 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_23)
+        Me.txtI1_26 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI1_26)
+        Me.txtE_24 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_24)
+        Me.txtH1_43 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_43)
+        Me.txtH1_2_3 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_2_3)
+        Me.txtF_29 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_29)
+        Me.txtH_31 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH_31)
+        Me.txtH1_3_2 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_3_2)
+        Me.txtH_32 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH_32)
+        Me.txtH1_4 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_4)
+        Me.txtH1_5 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_5)
+        Me.txtH1_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH1_6)
+        Me.txtJ_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtJ_6)
+        Me.txtJ_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtJ_7)
+        Me.txtJ_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtJ_8)
+        Me.txtJ_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtJ_9)
+        Me.txtK_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtK_6)
+        Me.txtK_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtK_7)
+        Me.txtK_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtK_8)
+        Me.txtK_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtK_9)
+        Me.txtL_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtL_6)
+        Me.txtL_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtL_7)
+        Me.txtL_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtL_8)
+        Me.txtL_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtL_9)
+        Me.txtE_25 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_25)
+        Me.txtE_26 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_26)
+        Me.txtE_27 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_27)
+        Me.txtE_28 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtE_28)
+        Me.txtF_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_6)
+        Me.txtF_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_7)
+        Me.txtF_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_9)
+        Me.txtF_10 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtF_10)
+        Me.txtG_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_6)
+        Me.txtG_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_7)
+        Me.txtG_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_8)
+        Me.txtG_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_9)
+        Me.txtG_10 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_10)
+        Me.txtH_14 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH_14)
+        Me.txtI_6 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI_6)
+        Me.txtI_7 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI_7)
+        Me.txtI_8 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI_8)
+        Me.txtI_9 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI_9)
+        Me.txtI_10 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtI_10)
+        Me.txtG_18 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtG_18)
+        Me.txtH_19 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txtH_19)
+        Me.txt149fb_3 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149fb_3)
+        Me.txt149fc_3 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149fc_3)
+        Me.txt149h_4 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149h_4)
+        Me.txt149h_1 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149h_1)
+        Me.txt149h_5 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149h_5)
+        Me.txt149HHC = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149HHC)
+        Me.txt149HHI = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149HHI)
+        Me.txt149HHJ = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149HHJ)
+        Me.txt149HHD = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149HHD)
+        Me.txt149HHH = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.txt149HHH)
+        Me.__na37473f76d4814e67eb34285 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na37473f76d4814e67eb34285)
+        Me.__n4c989e7b0bdd8d9c81d6e18d = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n4c989e7b0bdd8d9c81d6e18d)
+        Me.__n49958ca2e72a5dc877c0fa9f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n49958ca2e72a5dc877c0fa9f)
+        Me.__n27e585329a694b76ebd58676 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n27e585329a694b76ebd58676)
+        Me.__n44602a999abbebedf7de0ae1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n44602a999abbebedf7de0ae1)
+        Me.__nba2aef4e8af127c8f0356848 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nba2aef4e8af127c8f0356848)
+        Me.__naf6e7a8f6997348343d9e0e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__naf6e7a8f6997348343d9e0e7)
+        Me.__n75046585de3d1d05fdf793a3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n75046585de3d1d05fdf793a3)
+        Me.__na8e774a529ecac8cd402f402 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na8e774a529ecac8cd402f402)
+        Me.__n0b2971bb3cda0c3dbef0deb1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n0b2971bb3cda0c3dbef0deb1)
+        Me.__n1d2e36c0b4cdd850e7b387b3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1d2e36c0b4cdd850e7b387b3)
+        Me.__n48986d85f8c0a0601ef7c44a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n48986d85f8c0a0601ef7c44a)
+        Me.__n77adfc95029e73b173f60e55 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n77adfc95029e73b173f60e55)
+        Me.__n83891d7fe85c33e52c8b4e58 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n83891d7fe85c33e52c8b4e58)
+        Me.__n4e399d0536e9eb556ea05e7c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n4e399d0536e9eb556ea05e7c)
+        Me.__ndffc5883aeb580c84ea339b2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
+        Me.__n8655173af1ec080de2dae0c6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tbxOtherParticipation_Value As WebControl.WebTextBox
@@ -1909,4 +2369,234 @@ Partial Class Frm_Share_Capital
     Friend WithEvents Total___Camp201TextBox As WebControl.WebTextBox
     Friend WithEvents sptable As AxOWC11.AxSpreadsheet
     Friend WithEvents tab As System.Windows.Forms.TabControl
+    Friend WithEvents tbxPaidUpCapital As WebControl.WebTextBox
+    Friend WithEvents tbxincreasereduce As WebControl.WebTextBox
+    Friend WithEvents tbxend As WebControl.WebTextBox
+    Friend WithEvents tbxpreviousquarterend As WebControl.WebTextBox
+    Friend WithEvents tbxRegisterdPaidUpCapital_Total As WebControl.WebTextBox
+    Friend WithEvents tbxDifferenceShareMore As WebControl.WebTextBox
+    Friend WithEvents tbx_RevaluationSurplusGains_share As WebControl.WebTextBox
+    Friend WithEvents tbxCurrencyDifference As WebControl.WebTextBox
+    Friend WithEvents tbxOtherInternalBudget As WebControl.WebTextBox
+    Friend WithEvents tbxProfitCurrentYearUnallocated As WebControl.WebTextBox
+    Friend WithEvents tbxProfitPreviousYearUnallocated As WebControl.WebTextBox
+    Friend WithEvents tbxRegisterdPaidUpCapital_Share As WebControl.WebTextBox
+    Friend WithEvents tbxRegisterdPaidUpCapital_Value As WebControl.WebTextBox
+    Friend WithEvents tbxRegisterdPaidUpCapital_Premium As WebControl.WebTextBox
+    Friend WithEvents tbxAfter As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row6 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Col1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Row7 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R7C1 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row8 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R8C1 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row9 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R9C1 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row10 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R10C1 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Col2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R1C2 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row2 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Row3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R3C2 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row4 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R4C2 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Row5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R5C2 As WebControl.WebTextBox
+    Friend WithEvents Txt_R7C2 As WebControl.WebTextBox
+    Friend WithEvents Txt_R8C2 As WebControl.WebTextBox
+    Friend WithEvents Txt_R9C2 As WebControl.WebTextBox
+    Friend WithEvents Txt_R10C2 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Col3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R1C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R3C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R4C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R5C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R7C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R8C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R9C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R10C3 As WebControl.WebTextBox
+    Friend WithEvents Lbl_Col4 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Row11 As System.Windows.Forms.Label
+    Friend WithEvents Txt_R11C1 As WebControl.WebTextBox
+    Friend WithEvents Txt_R11C2 As WebControl.WebTextBox
+    Friend WithEvents Txt_R11C3 As WebControl.WebTextBox
+    Friend WithEvents Txt_R5C1 As WebControl.WebTextBox
+    Friend WithEvents Txt_R1C1 As WebControl.WebTextBox
+    Friend WithEvents Txt_R3C1 As WebControl.WebTextBox
+    Friend WithEvents Txt_R4C1 As WebControl.WebTextBox
+    Friend WithEvents Txt_Formname As WebControl.WebTextBox
+    Friend WithEvents Txt_Accode As WebControl.WebTextBox
+    Friend WithEvents GetTextBox_Azioni_Avente_Valore_Nominale_Inespresso As WebControl.WebTextBox
+    Friend WithEvents GetTextBox_Buchi_Azioni_Aumento_Previsto As WebControl.WebTextBox
+    Friend WithEvents S33m10_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S33m11_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S33m2_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S33m1_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S17m2_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S17m3_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S1sp9m1_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S17m4_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S1sp8m1_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents S35m1_Txt_1 As WebControl.WebTextBox
+    Friend WithEvents __ned84881810218c8698a054fd As WebControl.WebTextBox
+    Friend WithEvents __ne4c4dc8820db4972223043f6 As WebControl.WebTextBox
+    Friend WithEvents __n47f844a39ac23142445523cb As WebControl.WebTextBox
+    Friend WithEvents __n7a4f21b2c6b9c69afb76b227 As WebControl.WebTextBox
+    Friend WithEvents __ncf13d96a83a46484f881f389 As WebControl.WebTextBox
+    Friend WithEvents __n1b660866f12d0bbf96a8dbde As WebControl.WebTextBox
+    Friend WithEvents __n8d5e7ecfce08e1f05caf21a2 As WebControl.WebTextBox
+    Friend WithEvents __n0d8956e2d0bb1d75564b4539 As WebControl.WebTextBox
+    Friend WithEvents __nfd43c46a32827174ded67c66 As WebControl.WebTextBox
+    Friend WithEvents CBring_forward_TextBox As WebControl.WebTextBox
+    Friend WithEvents CLong_dated_shares_TextBox As WebControl.WebTextBox
+    Friend WithEvents CLong_dated_loan_stock_TextBox As WebControl.WebTextBox
+    Friend WithEvents tbxCamp101 As WebControl.WebTextBox
+    Friend WithEvents ctextbox_Reset82 As WebControl.WebTextBox
+    Friend WithEvents __nf2a8f5a7237bff17cfc695b8 As WebControl.WebTextBox
+    Friend WithEvents __n1627792883c540a7940bb400 As WebControl.WebTextBox
+    Friend WithEvents __n7bff368f1e75148da4270692 As WebControl.WebTextBox
+    Friend WithEvents __n557c754d26e2667287367a85 As WebControl.WebTextBox
+    Friend WithEvents __n73907589101a7e8ab83178e7 As WebControl.WebTextBox
+    Friend WithEvents __n52ea4c3bb569c1f05997042a As WebControl.WebTextBox
+    Friend WithEvents __n42809720add7c9285d851b6b As WebControl.WebTextBox
+    Friend WithEvents __n064b59039fc2d97b04d82933 As WebControl.WebTextBox
+    Friend WithEvents __n320e5e302b7c4c1bca978524 As WebControl.WebTextBox
+    Friend WithEvents __n19e3cd7e6f87199d50a61a6f As WebControl.WebTextBox
+    Friend WithEvents chktest As WebControl.WebTextBox
+    Friend WithEvents tbCodeInterneVal As WebControl.WebTextBox
+    Friend WithEvents btSearchAddUpdAndr As System.Windows.Forms.Button
+    Friend WithEvents btSearchModifierAndr As System.Windows.Forms.Button
+    Friend WithEvents txtS_k As System.Windows.Forms.TextBox
+    Friend WithEvents btEnrSearchAndr As System.Windows.Forms.Button
+    Friend WithEvents txtS_e As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_f As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_g As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_h As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_i As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_j As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_l As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_m As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_n As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_o As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_b As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_c As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_d As System.Windows.Forms.TextBox
+    Friend WithEvents txtS_z As System.Windows.Forms.TextBox
+    Friend WithEvents DGV_Details_Of_Share_Capital As GenericDataGridView.GenericDataGridView
+    Friend WithEvents DGV_Details_Of_Increase_Of_Share_Capital As GenericDataGridView.GenericDataGridView
+    Friend WithEvents txtD1_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtD1_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE01_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE01_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE01_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE1_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF02_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF1_39 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF02_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF022_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF022_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG1_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI1_20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_21 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI1_22 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_23 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI1_26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_24 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_43 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_2_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_29 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH_31 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_3_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH_32 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH1_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtJ_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtJ_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtJ_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtJ_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtK_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtK_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtK_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtK_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtL_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtL_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtL_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtL_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_25 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_26 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_27 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE_28 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtF_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH_14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtI_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtG_18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtH_19 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149fb_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149fc_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149h_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149h_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149h_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txt149HHC As System.Windows.Forms.TextBox
+    Friend WithEvents txt149HHI As System.Windows.Forms.TextBox
+    Friend WithEvents txt149HHJ As System.Windows.Forms.TextBox
+    Friend WithEvents txt149HHD As System.Windows.Forms.TextBox
+    Friend WithEvents txt149HHH As System.Windows.Forms.TextBox
+    Friend WithEvents __na37473f76d4814e67eb34285 As WebControl.WebTextBox
+    Friend WithEvents __n4c989e7b0bdd8d9c81d6e18d As WebControl.WebTextBox
+    Friend WithEvents __n49958ca2e72a5dc877c0fa9f As WebControl.WebTextBox
+    Friend WithEvents __n27e585329a694b76ebd58676 As WebControl.WebTextBox
+    Friend WithEvents __n44602a999abbebedf7de0ae1 As WebControl.WebTextBox
+    Friend WithEvents __nba2aef4e8af127c8f0356848 As WebControl.WebTextBox
+    Friend WithEvents __naf6e7a8f6997348343d9e0e7 As WebControl.WebTextBox
+    Friend WithEvents __n75046585de3d1d05fdf793a3 As WebControl.WebTextBox
+    Friend WithEvents __na8e774a529ecac8cd402f402 As WebControl.WebTextBox
+    Friend WithEvents __n0b2971bb3cda0c3dbef0deb1 As WebControl.WebTextBox
+    Friend WithEvents __n1d2e36c0b4cdd850e7b387b3 As WebControl.WebTextBox
+    Friend WithEvents __n48986d85f8c0a0601ef7c44a As WebControl.WebTextBox
+    Friend WithEvents __n77adfc95029e73b173f60e55 As WebControl.WebTextBox
+    Friend WithEvents __n83891d7fe85c33e52c8b4e58 As WebControl.WebTextBox
+    Friend WithEvents __n4e399d0536e9eb556ea05e7c As WebControl.WebTextBox
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As WebControl.WebTextBox
+    Friend WithEvents __n8655173af1ec080de2dae0c6 As WebControl.WebTextBox
 End Class

@@ -10,41 +10,17 @@ Partial Class Frm_Transdetails
         Dim CBalloonToolTip5 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Transdetails))
         Me.ger = New System.Windows.Forms.GroupBox()
-        Me.TEXT_trdt_const_fio_ser_nb = New WebControl.WebTextBox()
         Me.label_const_num = New System.Windows.Forms.Label()
-        Me.DTP_VALU_TRDT_VALU_DT = New System.Windows.Forms.DateTimePicker()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.TEXT_VAL_UNIT = New WebControl.WebTextBox()
         Me.label_const_date = New System.Windows.Forms.Label()
-        Me.DTP_expi_dt = New System.Windows.Forms.DateTimePicker()
         Me.label_const_office = New System.Windows.Forms.Label()
-        Me.TEXT_trdt_const_fio_ser_txt = New WebControl.WebTextBox()
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.TEXT_txtOrg = New WebControl.WebTextBox()
-        Me.Combo_trnTyp_base_ctgy_typ_cd = New WebControl.WebCombo()
-        Me.DTP_trdt_move_instr_dt = New System.Windows.Forms.DateTimePicker()
-        Me.txtDsc = New WebControl.WebTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.labelTrnSubType = New System.Windows.Forms.Label()
-        Me.cmbTrnSubType = New WebControl.WebCombo()
-        Me.TEXT_trdt_sgn_incm_tx_flg = New WebControl.WebTextBox()
-        Me.TEXT_cash_val = New WebControl.WebTextBox()
         Me.label_cash_value = New System.Windows.Forms.Label()
         Me.label_Price_value = New System.Windows.Forms.Label()
         Me.label_no_of = New System.Windows.Forms.Label()
         Me.label_transaction_datr = New System.Windows.Forms.Label()
-        Me.Combo_trnVal_crncy_cd = New WebControl.WebCombo()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.lblHeading = New System.Windows.Forms.Label()
         Me.ValueGroup = New System.Windows.Forms.GroupBox()
-        Me.TEXT_trdt_id = New WebControl.WebTextBox()
         Me.BookGroup = New System.Windows.Forms.GroupBox()
-        Me.TEXT_trdt_bk_val = New WebControl.WebTextBox()
-        Me.DTP_trdt_md_dt = New System.Windows.Forms.DateTimePicker()
-        Me.TEXT_txtInfUSD = New WebControl.WebTextBox()
-        Me.TEXT_txtCrrPrcUSD = New WebControl.WebTextBox()
-        Me.Label18 = New System.Windows.Forms.Label()
         Me.label_maturity_date = New System.Windows.Forms.Label()
         Me.label_Book_value = New System.Windows.Forms.Label()
         Me.label_csh_flg = New System.Windows.Forms.Label()
@@ -52,20 +28,8 @@ Partial Class Frm_Transdetails
         Me.rdbtnTPLT = New WebControl.WebRadioButton()
         Me.rdbtnToday = New WebControl.WebRadioButton()
         Me.comboBase = New System.Windows.Forms.Label()
-        Me.cboBase = New WebControl.WebCombo()
         Me.label_rate = New System.Windows.Forms.Label()
-        Me.dtpRate = New System.Windows.Forms.DateTimePicker()
-        Me.TEXT_trdt_exec_shr_prc = New WebControl.WebTextBox()
         Me.label_Price = New System.Windows.Forms.Label()
-        Me.Label39 = New System.Windows.Forms.Label()
-        Me.Label40 = New System.Windows.Forms.Label()
-        Me.WebCombo1 = New WebControl.WebCombo()
-        Me.Label41 = New System.Windows.Forms.Label()
-        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
-        Me.btnSave = New System.Windows.Forms.Button()
-        Me.btnClose = New System.Windows.Forms.Button()
-        Me.btnRprt1 = New System.Windows.Forms.Button()
-        Me.btnRprt2 = New System.Windows.Forms.Button()
         Me.ger.SuspendLayout()
         Me.ValueGroup.SuspendLayout()
         Me.BookGroup.SuspendLayout()
@@ -1197,8 +1161,6 @@ Partial Class Frm_Transdetails
         Me.Controls.Add(Me.cb_nullds)
         Me.im_upd = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.im_upd)
-        Me.btnSave = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnSave)
         Me.btnSaveContinue = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnSaveContinue)
         Me.txtshareHeldbyFrm = New WebControl.WebTextBox()
@@ -1213,7 +1175,6 @@ Partial Class Frm_Transdetails
         Me.Controls.Add(Me.btnhistory)
         Me.btnDelete = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnDelete)
-        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.GroupBox22 = New System.Windows.Forms.GroupBox()
         Me.Controls.Add(Me.GroupBox22)
         Me.txt_contactno = New WebControl.WebTextBox()
@@ -1436,114 +1397,74 @@ Partial Class Frm_Transdetails
         Me.Controls.Add(Me.btn_trans)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
-        Me.Combo_trnVal_crncy_cd = New WebControl.WebCombo()
-        Me.Controls.Add(Me.Combo_trnVal_crncy_cd)
-        Me.ger = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ger)
-        Me.TEXT_trdt_exec_shr_prc = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_exec_shr_prc)
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label2)
-        Me.Label4 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label4)
-        Me.label_Price = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_Price)
-        Me.Label39 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label39)
-        Me.Label40 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label40)
-        Me.WebCombo1 = New WebControl.WebCombo()
-        Me.Controls.Add(Me.WebCombo1)
-        Me.Label41 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label41)
-        Me.TEXT_trdt_const_fio_ser_nb = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_const_fio_ser_nb)
-        Me.btnClose = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnClose)
-        Me.btnRprt1 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnRprt1)
-        Me.btnRprt2 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnRprt2)
-        Me.ValueGroup = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ValueGroup)
-        Me.lblHeading = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblHeading)
-        Me.BookGroup = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.BookGroup)
-        Me.groupbxCshflw = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.groupbxCshflw)
-        Me.label_const_num = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_const_num)
-        Me.DTP_VALU_TRDT_VALU_DT = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP_VALU_TRDT_VALU_DT)
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label6)
-        Me.TEXT_VAL_UNIT = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_VAL_UNIT)
-        Me.label_const_date = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_const_date)
-        Me.DTP_expi_dt = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP_expi_dt)
-        Me.label_const_office = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_const_office)
-        Me.TEXT_trdt_const_fio_ser_txt = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_const_fio_ser_txt)
-        Me.Label9 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label9)
-        Me.TEXT_txtOrg = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_txtOrg)
-        Me.Combo_trnTyp_base_ctgy_typ_cd = New WebControl.WebCombo()
-        Me.Controls.Add(Me.Combo_trnTyp_base_ctgy_typ_cd)
-        Me.DTP_trdt_move_instr_dt = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP_trdt_move_instr_dt)
-        Me.txtDsc = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtDsc)
-        Me.labelTrnSubType = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.labelTrnSubType)
-        Me.cmbTrnSubType = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmbTrnSubType)
-        Me.TEXT_trdt_sgn_incm_tx_flg = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_sgn_incm_tx_flg)
-        Me.TEXT_cash_val = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_cash_val)
-        Me.label_cash_value = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_cash_value)
-        Me.label_Price_value = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_Price_value)
-        Me.label_no_of = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_no_of)
-        Me.label_transaction_datr = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_transaction_datr)
-        Me.TEXT_trdt_id = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_id)
-        Me.TEXT_trdt_bk_val = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_trdt_bk_val)
-        Me.DTP_trdt_md_dt = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP_trdt_md_dt)
-        Me.TEXT_txtInfUSD = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_txtInfUSD)
-        Me.TEXT_txtCrrPrcUSD = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TEXT_txtCrrPrcUSD)
-        Me.Label18 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label18)
-        Me.label_maturity_date = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_maturity_date)
-        Me.label_Book_value = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_Book_value)
-        Me.label_csh_flg = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_csh_flg)
-        Me.rdbtnTPLT = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.rdbtnTPLT)
-        Me.rdbtnToday = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.rdbtnToday)
-        Me.comboBase = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.comboBase)
-        Me.cboBase = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cboBase)
-        Me.label_rate = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label_rate)
-        Me.dtpRate = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtpRate)
+        Me.rd_startdate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_startdate)
+        Me.rd_periodend = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_periodend)
+        Me.rd_amount = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_amount)
+        Me.rd_status = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rd_status)
+        Me.rv_value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rv_value)
+        Me.rv_enddate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rv_enddate)
+        Me.cb_nullde = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.cb_nullde)
+        Me.txttransfrmde = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttransfrmde)
+        Me.dtptransfmdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtptransfmdate)
+        Me.txttransfrprchanageNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttransfrprchanageNo)
+        Me.txttransfrcertifiateNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttransfrcertifiateNo)
+        Me.txtNoShareholderChage = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoShareholderChage)
+        Me.dtpdatechange = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpdatechange)
+        Me.txtmodeshareHelheldbyTranto = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtmodeshareHelheldbyTranto)
+        Me.cmbDistnoTrans = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDistnoTrans)
+        Me.cmbAppNo = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAppNo)
+        Me.dtptransDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtptransDate)
+        Me.txttransMode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttransMode)
+        Me.cmbDistmentoTransform = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDistmentoTransform)
+        Me.txtNOsharetransfrm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNOsharetransfrm)
+        Me.txtfacevalueFr = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfacevalueFr)
+        Me.txtfacevalueTo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfacevalueTo)
+        Me.DtpDeclentFRom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDeclentFRom)
+        Me.dtpdistclFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpdistclFrom)
+        Me.txtDiffentnofrm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDiffentnofrm)
+        Me.txttfrvalueheldTrm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txttfrvalueheldTrm)
+        Me.rbtn_s = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbtn_s)
+        Me.rbtn_j = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbtn_j)
+        Me.cmbtransfreecate = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbtransfreecate)
+        Me.cmbtransfreename = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbtransfreename)
+        Me.cmbTrans = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbTrans)
+        Me.TxtTranName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtTranName1)
+        Me.TxtTranName2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtTranName2)
+        Me.TxtTranName3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtTranName3)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1569,11 +1490,11 @@ Partial Class Frm_Transdetails
     Friend WithEvents btnDelete As System.Windows.Forms.Button
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents Combo_trnVal_crncy_cd As WebControl.WebCombo
-    Friend WithEvents ger As WebControl.WebTextBox
+    Friend WithEvents ger As System.Windows.Forms.GroupBox
     Friend WithEvents TEXT_trdt_exec_shr_prc As WebControl.WebTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents label_Price As WebControl.WebTextBox
+    Friend WithEvents label_Price As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents WebCombo1 As WebControl.WebCombo
@@ -1582,44 +1503,78 @@ Partial Class Frm_Transdetails
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents btnRprt1 As System.Windows.Forms.Button
     Friend WithEvents btnRprt2 As System.Windows.Forms.Button
-    Friend WithEvents ValueGroup As WebControl.WebTextBox
+    Friend WithEvents ValueGroup As System.Windows.Forms.GroupBox
     Friend WithEvents lblHeading As System.Windows.Forms.Label
-    Friend WithEvents BookGroup As WebControl.WebTextBox
-    Friend WithEvents groupbxCshflw As WebControl.WebTextBox
-    Friend WithEvents label_const_num As WebControl.WebTextBox
+    Friend WithEvents BookGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents groupbxCshflw As System.Windows.Forms.GroupBox
+    Friend WithEvents label_const_num As System.Windows.Forms.Label
     Friend WithEvents DTP_VALU_TRDT_VALU_DT As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents TEXT_VAL_UNIT As WebControl.WebTextBox
-    Friend WithEvents label_const_date As WebControl.WebTextBox
+    Friend WithEvents label_const_date As System.Windows.Forms.Label
     Friend WithEvents DTP_expi_dt As System.Windows.Forms.DateTimePicker
-    Friend WithEvents label_const_office As WebControl.WebTextBox
+    Friend WithEvents label_const_office As System.Windows.Forms.Label
     Friend WithEvents TEXT_trdt_const_fio_ser_txt As WebControl.WebTextBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents TEXT_txtOrg As WebControl.WebTextBox
     Friend WithEvents Combo_trnTyp_base_ctgy_typ_cd As WebControl.WebCombo
     Friend WithEvents DTP_trdt_move_instr_dt As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtDsc As WebControl.WebTextBox
-    Friend WithEvents labelTrnSubType As WebControl.WebTextBox
+    Friend WithEvents labelTrnSubType As System.Windows.Forms.Label
     Friend WithEvents cmbTrnSubType As WebControl.WebCombo
     Friend WithEvents TEXT_trdt_sgn_incm_tx_flg As WebControl.WebTextBox
     Friend WithEvents TEXT_cash_val As WebControl.WebTextBox
-    Friend WithEvents label_cash_value As WebControl.WebTextBox
-    Friend WithEvents label_Price_value As WebControl.WebTextBox
-    Friend WithEvents label_no_of As WebControl.WebTextBox
-    Friend WithEvents label_transaction_datr As WebControl.WebTextBox
+    Friend WithEvents label_cash_value As System.Windows.Forms.Label
+    Friend WithEvents label_Price_value As System.Windows.Forms.Label
+    Friend WithEvents label_no_of As System.Windows.Forms.Label
+    Friend WithEvents label_transaction_datr As System.Windows.Forms.Label
     Friend WithEvents TEXT_trdt_id As WebControl.WebTextBox
     Friend WithEvents TEXT_trdt_bk_val As WebControl.WebTextBox
     Friend WithEvents DTP_trdt_md_dt As System.Windows.Forms.DateTimePicker
     Friend WithEvents TEXT_txtInfUSD As WebControl.WebTextBox
     Friend WithEvents TEXT_txtCrrPrcUSD As WebControl.WebTextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents label_maturity_date As WebControl.WebTextBox
-    Friend WithEvents label_Book_value As WebControl.WebTextBox
-    Friend WithEvents label_csh_flg As WebControl.WebTextBox
-    Friend WithEvents rdbtnTPLT As WebControl.WebCheckBox
-    Friend WithEvents rdbtnToday As WebControl.WebCheckBox
-    Friend WithEvents comboBase As WebControl.WebTextBox
+    Friend WithEvents label_maturity_date As System.Windows.Forms.Label
+    Friend WithEvents label_Book_value As System.Windows.Forms.Label
+    Friend WithEvents label_csh_flg As System.Windows.Forms.Label
+    Friend WithEvents rdbtnTPLT As WebControl.WebRadioButton
+    Friend WithEvents rdbtnToday As WebControl.WebRadioButton
+    Friend WithEvents comboBase As System.Windows.Forms.Label
     Friend WithEvents cboBase As WebControl.WebCombo
-    Friend WithEvents label_rate As WebControl.WebTextBox
+    Friend WithEvents label_rate As System.Windows.Forms.Label
     Friend WithEvents dtpRate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rd_startdate As WebControl.WebTextBox
+    Friend WithEvents rd_periodend As WebControl.WebTextBox
+    Friend WithEvents rd_amount As WebControl.WebTextBox
+    Friend WithEvents rd_status As WebControl.WebTextBox
+    Friend WithEvents rv_value As WebControl.WebTextBox
+    Friend WithEvents rv_enddate As WebControl.WebTextBox
+    Friend WithEvents cb_nullde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txttransfrmde As WebControl.WebTextBox
+    Friend WithEvents dtptransfmdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txttransfrprchanageNo As WebControl.WebTextBox
+    Friend WithEvents txttransfrcertifiateNo As WebControl.WebTextBox
+    Friend WithEvents txtNoShareholderChage As WebControl.WebTextBox
+    Friend WithEvents dtpdatechange As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtmodeshareHelheldbyTranto As WebControl.WebTextBox
+    Friend WithEvents cmbDistnoTrans As WebControl.WebCombo
+    Friend WithEvents cmbAppNo As WebControl.WebCombo
+    Friend WithEvents dtptransDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txttransMode As WebControl.WebTextBox
+    Friend WithEvents cmbDistmentoTransform As WebControl.WebCombo
+    Friend WithEvents txtNOsharetransfrm As WebControl.WebTextBox
+    Friend WithEvents txtfacevalueFr As WebControl.WebTextBox
+    Friend WithEvents txtfacevalueTo As WebControl.WebTextBox
+    Friend WithEvents DtpDeclentFRom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpdistclFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtDiffentnofrm As WebControl.WebTextBox
+    Friend WithEvents txttfrvalueheldTrm As WebControl.WebTextBox
+    Friend WithEvents rbtn_s As WebControl.WebCheckBox
+    Friend WithEvents rbtn_j As WebControl.WebCheckBox
+    Friend WithEvents cmbtransfreecate As WebControl.WebCombo
+    Friend WithEvents cmbtransfreename As WebControl.WebCombo
+    Friend WithEvents cmbTrans As WebControl.WebCombo
+    Friend WithEvents TxtTranName1 As WebControl.WebTextBox
+    Friend WithEvents TxtTranName2 As WebControl.WebTextBox
+    Friend WithEvents TxtTranName3 As WebControl.WebTextBox
 End Class

@@ -2914,6 +2914,66 @@ Partial Class Frm_genrateMGT7
         Me.Controls.Add(Me.chk_copy)
         Me.txt = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt)
+        Me.__nffe679bb831c95b67dc17819 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nffe679bb831c95b67dc17819)
+        Me.__n9652595f37edd08c51dfa265 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n9652595f37edd08c51dfa265)
+        Me.__nbd3dd7a61e34584edd374ac1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nbd3dd7a61e34584edd374ac1)
+        Me.__n332078622e9d44ebffd2e1df = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n332078622e9d44ebffd2e1df)
+        Me.__n3ff9292ba5f21031dff50cc2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3ff9292ba5f21031dff50cc2)
+        Me.__nf5ced90fd1be73a76a863237 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nf5ced90fd1be73a76a863237)
+        Me.__n2d88972e9536ba54deed37db = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n2d88972e9536ba54deed37db)
+        Me.__n951a5261ad98036aba4de65a = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n951a5261ad98036aba4de65a)
+        Me.__nddc33e37775dda87f02e504e = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nddc33e37775dda87f02e504e)
+        Me.__n730cf5cef8fe9097fe1f450c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n730cf5cef8fe9097fe1f450c)
+        Me.__na352b1a99ea9f8e7a2db9014 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__na352b1a99ea9f8e7a2db9014)
+        Me.__ndffc5883aeb580c84ea339b2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
+        Me.__nf9535535516e208e35e9c0e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf9535535516e208e35e9c0e7)
+        Me.__nd2b626dae0c97499d0cc2bdc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd2b626dae0c97499d0cc2bdc)
+        Me.__ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne8546cc76760ca144478fd5a)
+        Me.__n7a53cc5deb60512f3dacacc7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7a53cc5deb60512f3dacacc7)
+        Me.cmbDirector = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDirector)
+        Me.cmbCompanySecretary = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbCompanySecretary)
+        Me.CmbAuthorisedMemberId = New WebControl.WebCombo()
+        Me.Controls.Add(Me.CmbAuthorisedMemberId)
+        Me.chkOption3A = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkOption3A)
+        Me.chkOption3B = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkOption3B)
+        Me.chkOption5A = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkOption5A)
+        Me.chkCheck3 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCheck3)
+        Me.txtText5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtText5)
+        Me.txtText6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtText6)
+        Me.cbEsop = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.cbEsop)
+        Me.w1_sheet = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.w1_sheet)
+        Me.w2_sheet = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.w2_sheet)
+        Me.W_sheet = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.W_sheet)
+        Me.ContextMenuStrip5 = New System.Windows.Forms.ContextMenuStrip()
+        Me.ContextMenuStrip8 = New System.Windows.Forms.ContextMenuStrip()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -3148,4 +3208,35 @@ Partial Class Frm_genrateMGT7
     Friend WithEvents txt_PrefixMore As WebControl.WebTextBox
     Friend WithEvents chk_copy As System.Windows.Forms.CheckBox
     Friend WithEvents txt As WebControl.WebTextBox
+    Friend WithEvents __nffe679bb831c95b67dc17819 As WebControl.WebCheckBox
+    Friend WithEvents __n9652595f37edd08c51dfa265 As WebControl.WebCheckBox
+    Friend WithEvents __nbd3dd7a61e34584edd374ac1 As WebControl.WebCheckBox
+    Friend WithEvents __n332078622e9d44ebffd2e1df As WebControl.WebCheckBox
+    Friend WithEvents __n3ff9292ba5f21031dff50cc2 As WebControl.WebTextBox
+    Friend WithEvents __nf5ced90fd1be73a76a863237 As WebControl.WebCheckBox
+    Friend WithEvents __n2d88972e9536ba54deed37db As WebControl.WebCheckBox
+    Friend WithEvents __n951a5261ad98036aba4de65a As WebControl.WebCheckBox
+    Friend WithEvents __nddc33e37775dda87f02e504e As WebControl.WebCheckBox
+    Friend WithEvents __n730cf5cef8fe9097fe1f450c As WebControl.WebTextBox
+    Friend WithEvents __na352b1a99ea9f8e7a2db9014 As WebControl.WebCheckBox
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As WebControl.WebTextBox
+    Friend WithEvents __nf9535535516e208e35e9c0e7 As WebControl.WebTextBox
+    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As WebControl.WebTextBox
+    Friend WithEvents __ne8546cc76760ca144478fd5a As WebControl.WebTextBox
+    Friend WithEvents __n7a53cc5deb60512f3dacacc7 As WebControl.WebTextBox
+    Friend WithEvents cmbDirector As WebControl.WebCombo
+    Friend WithEvents cmbCompanySecretary As WebControl.WebCombo
+    Friend WithEvents CmbAuthorisedMemberId As WebControl.WebCombo
+    Friend WithEvents chkOption3A As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOption3B As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOption5A As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCheck3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtText5 As WebControl.WebTextBox
+    Friend WithEvents txtText6 As WebControl.WebTextBox
+    Friend WithEvents cbEsop As WebControl.WebCheckBox
+    Friend WithEvents w1_sheet As AxOWC11.AxSpreadsheet
+    Friend WithEvents w2_sheet As AxOWC11.AxSpreadsheet
+    Friend WithEvents W_sheet As AxOWC11.AxSpreadsheet
+    Friend WithEvents ContextMenuStrip5 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ContextMenuStrip8 As System.Windows.Forms.ContextMenuStrip
 End Class

@@ -998,10 +998,16 @@ Partial Class RegisterMBP_4
         Me.DataGridViewTextBoxColumn15 = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.CmbAuditorName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Repayableafter = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Controls.Add(Me.Column8)
         Me.txtDateFrom = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.txtDateFrom)
+        Me.txtDateTo = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.txtDateTo)
+        Me.mnucopypaste = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mnucopypaste)
+        Me.dgv_4_checklist = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dgv_4_checklist)
+        Me.cms_shortcut = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cms_shortcut)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1075,6 +1081,10 @@ Partial Class RegisterMBP_4
     Friend WithEvents btn_4_delete As System.Windows.Forms.Button
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents tbtn_reportview As System.Windows.Forms.Button
-    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As GenericDataGridView.GenericDataGridView.CalendarColumn
     Friend WithEvents txtDateFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtDateTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents mnucopypaste As WebControl.WebTextBox
+    Friend WithEvents dgv_4_checklist As System.Windows.Forms.DataGridView
+    Friend WithEvents cms_shortcut As WebControl.WebTextBox
 End Class

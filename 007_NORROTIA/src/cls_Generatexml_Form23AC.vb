@@ -92,7 +92,7 @@ Public Class cls_Generatexml_Form23AC
     ''' follow the dsvalidate load because it reads that dataset's file-path table.
     ''' </summary>
     Private Sub GetValidationData()
-        Dim objCompany As New CompanyMaster
+        Dim objCompany As New W23ACBLL.CompanyMaster
         dsCompanymaster = objCompany.GetData_GenerateXml_Form23AC(yearc)
         objCompany = Nothing
 

@@ -162,7 +162,7 @@ Partial Public Class cls_Generatexml_FormAOC4
     ''' </summary>
     Private Sub GetData()
 
-        Dim objCom As New CompanyMaster
+        Dim objCom As New W23ACBLL.CompanyMaster
 
         dsCompany = objCom.GetData_GenerateXml_FormAOC4New(FYear)
 

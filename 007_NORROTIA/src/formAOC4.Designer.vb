@@ -2010,6 +2010,30 @@ Partial Class formAOC4
         Me.Controls.Add(Me.__nab897fbdedfa502b2d839b6a)
         Me.__ndc0e9c3658a1a3ed1ec94274 = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
+        Me.AxSpreadsheet3 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.AxSpreadsheet3)
+        Me.TextBox271 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox271)
+        Me.TextBox272 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox272)
+        Me.TextBox273 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox273)
+        Me.tabCtrlWorkBK = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabCtrlWorkBK)
+        Me.tbTotSMKAwal = New System.Windows.Forms.TabPage()
+        Me.wbBukBu3 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.wbBukBu3)
+        Me.cbSMKType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbSMKType)
+        Me.tbKeterangan = New System.Windows.Forms.TabPage()
+        Me.tbSMBB = New System.Windows.Forms.TabPage()
+        Me.tbSMBJ = New System.Windows.Forms.TabPage()
+        Me._ND_9_Other_Comprehensive_Incom = New WebControl.WebTextBox()
+        Me.Controls.Add(Me._ND_9_Other_Comprehensive_Incom)
+        Me.__na12871fee210fb8619291eae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na12871fee210fb8619291eae)
+        Me.__nba3f41a0f9a89d07b7bfb26e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nba3f41a0f9a89d07b7bfb26e)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -2157,4 +2181,18 @@ Partial Class formAOC4
     Friend WithEvents __nffe679bb831c95b67dc17819 As AxOWC11.AxSpreadsheet
     Friend WithEvents __nab897fbdedfa502b2d839b6a As AxOWC11.AxSpreadsheet
     Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As AxOWC11.AxSpreadsheet
+    Friend WithEvents AxSpreadsheet3 As AxOWC11.AxSpreadsheet
+    Friend WithEvents TextBox271 As WebControl.WebTextBox
+    Friend WithEvents TextBox272 As WebControl.WebTextBox
+    Friend WithEvents TextBox273 As WebControl.WebTextBox
+    Friend WithEvents tabCtrlWorkBK As System.Windows.Forms.TabControl
+    Friend WithEvents tbTotSMKAwal As System.Windows.Forms.TabPage
+    Friend WithEvents wbBukBu3 As AxOWC11.AxSpreadsheet
+    Friend WithEvents cbSMKType As WebControl.WebCombo
+    Friend WithEvents tbKeterangan As System.Windows.Forms.TabPage
+    Friend WithEvents tbSMBB As System.Windows.Forms.TabPage
+    Friend WithEvents tbSMBJ As System.Windows.Forms.TabPage
+    Friend WithEvents _ND_9_Other_Comprehensive_Incom As WebControl.WebTextBox
+    Friend WithEvents __na12871fee210fb8619291eae As WebControl.WebTextBox
+    Friend WithEvents __nba3f41a0f9a89d07b7bfb26e As WebControl.WebTextBox
 End Class

@@ -112,6 +112,8 @@ Partial Class frm_AddFootNote
         Me.Text = "ประกาศเตือนล่วงหน้า"
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
+        Me.AppConfig = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.AppConfig)
         Me.ResumeLayout(False)
 
     End Sub
@@ -121,4 +123,5 @@ Partial Class frm_AddFootNote
     Friend WithEvents btn_Save As System.Windows.Forms.Button
     Public WithEvents txt_FootNote As System.Windows.Forms.TextBox
     Friend WithEvents FormCaption1 As UIComponents.FormCaption
+    Friend WithEvents AppConfig As WebControl.WebTextBox
 End Class

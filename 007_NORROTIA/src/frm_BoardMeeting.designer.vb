@@ -1624,6 +1624,90 @@ Partial Class frm_BoardMeeting
         Me.Controls.Add(Me.btn_video)
         Me.DGBRDetails = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.DGBRDetails)
+        Me.DataGridView_Attend = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DataGridView_Attend)
+        Me.lsv_SubJectMeet = New WebControl.WebCombo()
+        Me.Controls.Add(Me.lsv_SubJectMeet)
+        Me.btn_addSubJectMeeting = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_addSubJectMeeting)
+        Me.txtchang_SubJectname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtchang_SubJectname)
+        Me.txtSetS_SubJectMeeting = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSetS_SubJectMeeting)
+        Me.txtsubJectMeeting = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsubJectMeeting)
+        Me.dtp_requi = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_requi)
+        Me.dtp_Completefrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Completefrom)
+        Me.dtp_pickto = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_pickto)
+        Me.dtp_reqi2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_reqi2)
+        Me.btn_Word = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btn_Word)
+        Me.rdo_AllAttend = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdo_AllAttend)
+        Me.txtcomsearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtcomsearch)
+        Me.txt_pickup4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pickup4)
+        Me.txt_pickup3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_pickup3)
+        Me.chk_showAttend = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_showAttend)
+        Me.chk_Resolu = New WebControl.WebCombo()
+        Me.Controls.Add(Me.chk_Resolu)
+        Me.lbl_TopicCount = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_TopicCount)
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.ListView2)
+        Me.btnUpdate = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnUpdate)
+        Me.dtpMeetDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpMeetDate)
+        Me.txtTotDir = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTotDir)
+        Me.txtPlace = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPlace)
+        Me.txtAttDir = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAttDir)
+        Me.txtAttedDirAL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAttedDirAL)
+        Me.txtMeetNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMeetNo)
+        Me.rbVirtual = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbVirtual)
+        Me.txtMediatorName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMediatorName)
+        Me.dtpPreMeetDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpPreMeetDate)
+        Me.dtpMeetNoticeDte = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpMeetNoticeDte)
+        Me.dtpChairManTime = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpChairManTime)
+        Me.dtpTimeNotice = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpTimeNotice)
+        Me.TreeView1 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.TreeView1)
+        Me.rbNotAvail = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbNotAvail)
+        Me.menureject = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.menureject)
+        Me.txtBx_MPresent = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBx_MPresent)
+        Me.txtBx_MApp = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBx_MApp)
+        Me.txtBx_Total = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBx_Total)
+        Me.cms_Available = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cms_Available)
+        Me.cms_Apt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cms_Apt)
+        Me.txtBx_Other = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBx_Other)
+        Me.lblStatus = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblStatus)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1736,4 +1820,46 @@ Partial Class frm_BoardMeeting
     Friend WithEvents chkselectall As System.Windows.Forms.CheckBox
     Friend WithEvents btn_mnually As System.Windows.Forms.Button
     Friend WithEvents DGBRDetails As GenericDataGridView.GenericDataGridView
+    Friend WithEvents DataGridView_Attend As GenericDataGridView.GenericDataGridView
+    Friend WithEvents lsv_SubJectMeet As WebControl.WebCombo
+    Friend WithEvents btn_addSubJectMeeting As System.Windows.Forms.Button
+    Friend WithEvents txtchang_SubJectname As WebControl.WebTextBox
+    Friend WithEvents txtSetS_SubJectMeeting As WebControl.WebTextBox
+    Friend WithEvents txtsubJectMeeting As WebControl.WebTextBox
+    Friend WithEvents dtp_requi As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_Completefrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_pickto As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_reqi2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btn_Word As System.Windows.Forms.Button
+    Friend WithEvents rdo_AllAttend As System.Windows.Forms.RadioButton
+    Friend WithEvents txtcomsearch As WebControl.WebTextBox
+    Friend WithEvents txt_pickup4 As WebControl.WebTextBox
+    Friend WithEvents txt_pickup3 As WebControl.WebTextBox
+    Friend WithEvents chk_showAttend As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Resolu As WebControl.WebCombo
+    Friend WithEvents lbl_TopicCount As System.Windows.Forms.Label
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents dtpMeetDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtTotDir As WebControl.WebTextBox
+    Friend WithEvents txtPlace As WebControl.WebTextBox
+    Friend WithEvents txtAttDir As WebControl.WebTextBox
+    Friend WithEvents txtAttedDirAL As WebControl.WebTextBox
+    Friend WithEvents txtMeetNo As WebControl.WebTextBox
+    Friend WithEvents rbVirtual As WebControl.WebRadioButton
+    Friend WithEvents txtMediatorName As WebControl.WebTextBox
+    Friend WithEvents dtpPreMeetDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpMeetNoticeDte As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpChairManTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpTimeNotice As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TreeView1 As System.Windows.Forms.ListView
+    Friend WithEvents rbNotAvail As WebControl.WebRadioButton
+    Friend WithEvents menureject As WebControl.WebTextBox
+    Friend WithEvents txtBx_MPresent As WebControl.WebTextBox
+    Friend WithEvents txtBx_MApp As WebControl.WebTextBox
+    Friend WithEvents txtBx_Total As WebControl.WebTextBox
+    Friend WithEvents cms_Available As WebControl.WebTextBox
+    Friend WithEvents cms_Apt As WebControl.WebTextBox
+    Friend WithEvents txtBx_Other As WebControl.WebTextBox
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
 End Class

@@ -557,6 +557,375 @@ Partial Class frm_CapitalStructure
         Me.Controls.Add(Me.__n58f7b0780592032e4d8602a3)
         Me.__n60f36778672960a29dea1793 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__n60f36778672960a29dea1793)
+        Me.txt_EntName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_EntName)
+        Me.txt_CapStructPaidupCapNP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructPaidupCapNP)
+        Me.txt_CapStructAuthoriseCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructAuthoriseCapital)
+        Me.txt_CapStructPaidupCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructPaidupCapital)
+        Me.txt_CapStructBondLoanCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructBondLoanCapital)
+        Me.txt_CapitalLside = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapitalLside)
+        Me.txt_CapStructPreferredShareCap = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructPreferredShareCap)
+        Me.txt_CapStructCommonShareCap = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructCommonShareCap)
+        Me.txt_CapStructOtherCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructOtherCapital)
+        Me.txt_LongtermBorLside = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_LongtermBorLside)
+        Me.txt_CapStructOtherNonCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructOtherNonCTL)
+        Me.txt_CapStructOtherSubCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructOtherSubCTL)
+        Me.txt_CapStructTaxBenefitCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructTaxBenefitCTL)
+        Me.txt_CapStructOCICTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructOCICTL)
+        Me.txt_CapStructAccumCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructAccumCTL)
+        Me.txt_CapStructAmoutBGRCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructAmoutBGRCTL)
+        Me.txt_CapStructFundCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructFundCTL)
+        Me.txt_CapStructSurplusNDivd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructSurplusNDivd)
+        Me.txt_CapStructRetainCreatEstate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructRetainCreatEstate)
+        Me.txt_CapStructTemporaryAccountCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructTemporaryAccountCTL)
+        Me.txt_CapStructOWcTLSIC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStructOWcTLSIC)
+        Me.txt_BookOpenItemsCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookOpenItemsCTL)
+        Me.txt_BookAbiotoNonCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoNonCTL)
+        Me.txt_BookAbiotoSubtoCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoSubtoCTL)
+        Me.txt_BookAbiotoTaxBRFCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoTaxBRFCTL)
+        Me.txt_BookAbiotoEtoOCICTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoEtoOCICTL)
+        Me.txt_BookAbiotoAetoCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoAetoCTL)
+        Me.txt_BookAbiotoAtoEBATCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoAtoEBATCTL)
+        Me.txt_BookAbiotoAFPSWEBTCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoAFPSWEBTCTL)
+        Me.txt_BookAbiotoAtoSETSICCTL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BookAbiotoAtoSETSICCTL)
+        Me.txt_CapStruct_NumRatioShareIssued = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStruct_NumRatioShareIssued)
+        Me.txt_CapStruct_AsValSharesOptionConverts = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CapStruct_AsValSharesOptionConverts)
+        Me.UltraTextMember9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember9)
+        Me.UltraTextMember1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember1)
+        Me.UltraTextMember4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember4)
+        Me.UltraTextMember7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember7)
+        Me.UcBorshoItemPressControl1 = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.UcBorshoItemPressControl1)
+        Me.UltraTextMember10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember10)
+        Me.UltraTextMember11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember11)
+        Me.UltraTextMember12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember12)
+        Me.UltraTextMember14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember14)
+        Me.UltraTextMember15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember15)
+        Me.UltraTextMember13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember13)
+        Me.UltraTextMember16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember16)
+        Me.UltraTextMember17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember17)
+        Me.UltraTextMember18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember18)
+        Me.UltraTextMember19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember19)
+        Me.UltraTextMember21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember21)
+        Me.UltraTextMember22 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember22)
+        Me.UltraTextMember20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember20)
+        Me.UltraTextMember23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember23)
+        Me.UltraTextMember24 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember24)
+        Me.UltraTextMember25 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember25)
+        Me.UltraTextMember26 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember26)
+        Me.UltraTextMember28 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember28)
+        Me.UltraTextMember29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember29)
+        Me.UltraTextMember27 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember27)
+        Me.UltraTextMember30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember30)
+        Me.UltraTextMember40 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember40)
+        Me.UltraTextMember31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember31)
+        Me.UltraTextMember34 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember34)
+        Me.UltraTextMember37 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.UltraTextMember37)
+        Me.E_r_c_a__2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__2)
+        Me.G_r_c_a__2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__2)
+        Me.E_r_c_a__3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__3)
+        Me.G_r_c_a__3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__3)
+        Me.E_r_c_a__4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__4)
+        Me.G_r_c_a__4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__4)
+        Me.E_r_c_a__5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__5)
+        Me.G_r_c_a__5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__5)
+        Me.E_r_c_a__6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__6)
+        Me.G_r_c_a__6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__6)
+        Me.E_r_c_a__7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__7)
+        Me.G_r_c_a__7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__7)
+        Me.E_r_c_a__8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__8)
+        Me.G_r_c_a__8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__8)
+        Me.E_r_c_a__9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__9)
+        Me.G_r_c_a__9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__9)
+        Me.E_r_c_a__10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__10)
+        Me.G_r_c_a__10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__10)
+        Me.E_r_c_a__11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__11)
+        Me.G_r_c_a__11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__11)
+        Me.E_r_c_a__12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__12)
+        Me.G_r_c_a__12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__12)
+        Me.E_r_c_a__13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__13)
+        Me.G_r_c_a__13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__13)
+        Me.E_r_c_a__14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__14)
+        Me.G_r_c_a__14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__14)
+        Me.E_r_c_a__15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__15)
+        Me.G_r_c_a__15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__15)
+        Me.E_r_c_a__16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__16)
+        Me.G_r_c_a__16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__16)
+        Me.E_r_c_a__17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__17)
+        Me.G_r_c_a__17 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__17)
+        Me.E_r_c_a__18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__18)
+        Me.G_r_c_a__18 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__18)
+        Me.E_r_c_a__19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__19)
+        Me.G_r_c_a__19 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__19)
+        Me.E_r_c_a__20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__20)
+        Me.G_r_c_a__20 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__20)
+        Me.E_r_c_a__21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.E_r_c_a__21)
+        Me.G_r_c_a__21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.G_r_c_a__21)
+        Me.__n2d8a2f07b3508ed650e91220 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2d8a2f07b3508ed650e91220)
+        Me.__ndffc5883aeb580c84ea339b2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
+        Me.__ndbc1b4c900ffe48d575b5da5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ndbc1b4c900ffe48d575b5da5)
+        Me.__n1f18d650d205d71d934c3646 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1f18d650d205d71d934c3646)
+        Me.__nffe679bb831c95b67dc17819 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nffe679bb831c95b67dc17819)
+        Me.__na12871fee210fb8619291eae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na12871fee210fb8619291eae)
+        Me.__nb7586d310e5efb1b7d10a917 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nb7586d310e5efb1b7d10a917)
+        Me.__nf94d7226f46fe9ddfec9f135 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf94d7226f46fe9ddfec9f135)
+        Me.__n7a53cc5deb60512f3dacacc7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7a53cc5deb60512f3dacacc7)
+        Me.__ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne8546cc76760ca144478fd5a)
+        Me.__nd2b626dae0c97499d0cc2bdc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd2b626dae0c97499d0cc2bdc)
+        Me.__n4a095b18e3bbcbddb68389e0 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n4a095b18e3bbcbddb68389e0)
+        Me.__ndc0e9c3658a1a3ed1ec94274 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
+        Me.__n067dba1d4cb3765f24fcd163 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n067dba1d4cb3765f24fcd163)
+        Me.__nbd3dd7a61e34584edd374ac1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbd3dd7a61e34584edd374ac1)
+        Me.__n14016934aaeb3931346dc771 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n14016934aaeb3931346dc771)
+        Me.__n2d37035d29adb13da1bc43a5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2d37035d29adb13da1bc43a5)
+        Me.__nffd2b38b328fe2e10d03587f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nffd2b38b328fe2e10d03587f)
+        Me.__n2f0fd1e89b8de1d57292742e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2f0fd1e89b8de1d57292742e)
+        Me.__nae73cbf5ed35a09a919057d9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nae73cbf5ed35a09a919057d9)
+        Me.__na7f9045547466ec8dd4ae6db = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na7f9045547466ec8dd4ae6db)
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents txt_EntName As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructPaidupCapNP As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructAuthoriseCapital As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructPaidupCapital As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructBondLoanCapital As WebControl.WebTextBox
+    Friend WithEvents txt_CapitalLside As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructPreferredShareCap As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructCommonShareCap As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructOtherCapital As WebControl.WebTextBox
+    Friend WithEvents txt_LongtermBorLside As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructOtherNonCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructOtherSubCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructTaxBenefitCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructOCICTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructAccumCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructAmoutBGRCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructFundCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructSurplusNDivd As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructRetainCreatEstate As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructTemporaryAccountCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStructOWcTLSIC As WebControl.WebTextBox
+    Friend WithEvents txt_BookOpenItemsCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoNonCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoSubtoCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoTaxBRFCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoEtoOCICTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoAetoCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoAtoEBATCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoAFPSWEBTCTL As WebControl.WebTextBox
+    Friend WithEvents txt_BookAbiotoAtoSETSICCTL As WebControl.WebTextBox
+    Friend WithEvents txt_CapStruct_NumRatioShareIssued As WebControl.WebTextBox
+    Friend WithEvents txt_CapStruct_AsValSharesOptionConverts As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember9 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember1 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember4 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember7 As WebControl.WebTextBox
+    Friend WithEvents UcBorshoItemPressControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents UltraTextMember10 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember11 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember12 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember14 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember15 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember13 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember16 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember17 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember18 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember19 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember21 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember22 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember20 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember23 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember24 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember25 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember26 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember28 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember29 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember27 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember30 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember40 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember31 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember34 As WebControl.WebTextBox
+    Friend WithEvents UltraTextMember37 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__2 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__2 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__3 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__3 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__4 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__4 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__5 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__5 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__6 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__6 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__7 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__7 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__8 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__8 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__9 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__9 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__10 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__10 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__11 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__11 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__12 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__12 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__13 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__13 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__14 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__14 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__15 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__15 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__16 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__16 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__17 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__17 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__18 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__18 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__19 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__19 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__20 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__20 As WebControl.WebTextBox
+    Friend WithEvents E_r_c_a__21 As WebControl.WebTextBox
+    Friend WithEvents G_r_c_a__21 As WebControl.WebTextBox
+    Friend WithEvents __n2d8a2f07b3508ed650e91220 As WebControl.WebTextBox
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As WebControl.WebTextBox
+    Friend WithEvents __ndbc1b4c900ffe48d575b5da5 As WebControl.WebTextBox
+    Friend WithEvents __n1f18d650d205d71d934c3646 As WebControl.WebTextBox
+    Friend WithEvents __nffe679bb831c95b67dc17819 As WebControl.WebTextBox
+    Friend WithEvents __na12871fee210fb8619291eae As WebControl.WebTextBox
+    Friend WithEvents __nb7586d310e5efb1b7d10a917 As WebControl.WebTextBox
+    Friend WithEvents __nf94d7226f46fe9ddfec9f135 As WebControl.WebTextBox
+    Friend WithEvents __n7a53cc5deb60512f3dacacc7 As WebControl.WebTextBox
+    Friend WithEvents __ne8546cc76760ca144478fd5a As WebControl.WebTextBox
+    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As WebControl.WebTextBox
+    Friend WithEvents __n4a095b18e3bbcbddb68389e0 As WebControl.WebTextBox
+    Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As WebControl.WebTextBox
+    Friend WithEvents __n067dba1d4cb3765f24fcd163 As WebControl.WebTextBox
+    Friend WithEvents __nbd3dd7a61e34584edd374ac1 As WebControl.WebTextBox
+    Friend WithEvents __n14016934aaeb3931346dc771 As WebControl.WebTextBox
+    Friend WithEvents __n2d37035d29adb13da1bc43a5 As WebControl.WebTextBox
+    Friend WithEvents __nffd2b38b328fe2e10d03587f As WebControl.WebTextBox
+    Friend WithEvents __n2f0fd1e89b8de1d57292742e As WebControl.WebTextBox
+    Friend WithEvents __nae73cbf5ed35a09a919057d9 As WebControl.WebTextBox
+    Friend WithEvents __na7f9045547466ec8dd4ae6db As WebControl.WebTextBox
 End Class

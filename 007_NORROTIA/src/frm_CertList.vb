@@ -194,7 +194,7 @@ Partial Public Class frm_CertList
     ''' Loads all companies into ds_compdetl for the UnLink Director submenu.
     ''' </summary>
     Private Sub LoadCombo()
-        Dim objCom As New CompanyMaster
+        Dim objCom As New W23ACBLL.CompanyMaster
         Me.ds_compdetl = objCom.GetDataCompanyDetails
         objCom = Nothing
     End Sub

@@ -467,6 +467,42 @@ Partial Class frm_DetailedProfitLoss
         Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_e)
         Me.txt_forgnXchnGL_prevse_year_f = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_f)
+        Me.lbl_forgnXchnGL_a = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_a)
+        Me.lbl_forgnXchnGL_b = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_b)
+        Me.lbl_forgnXchnGL_c = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_c)
+        Me.lbl_forgnXchnGL_d = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_d)
+        Me.lbl_forgnXchnGL_e = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_e)
+        Me.lbl_forgnXchnGL_f = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_f)
+        Me.lbl_forgnXchnGL_g = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_g)
+        Me.lbl_forgnXchnGL_h = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_h)
+        Me.lbl_forgnXchnGL_i = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_i)
+        Me.lbl_forgnXchnGL_j = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_j)
+        Me.lbl_forgnXchnGL_k = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_k)
+        Me.lbl_forgnXchnGL_l = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_l)
+        Me.lbl_forgnXchnGL_m = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_m)
+        Me.lbl_forgnXchnGL_n = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_n)
+        Me.lbl_forgnXchnGL_o = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_o)
+        Me.lbl_forgnXchnGL_p = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_p)
+        Me.lbl_forgnXchnGL_q = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_forgnXchnGL_q)
+        Me.TextBox29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox29)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txt_forgnXchnGL_currnt_year_b As WebControl.WebTextBox
@@ -479,4 +515,22 @@ Partial Class frm_DetailedProfitLoss
     Friend WithEvents txt_forgnXchnGL_prevse_year_d As WebControl.WebTextBox
     Friend WithEvents txt_forgnXchnGL_prevse_year_e As WebControl.WebTextBox
     Friend WithEvents txt_forgnXchnGL_prevse_year_f As WebControl.WebTextBox
+    Friend WithEvents lbl_forgnXchnGL_a As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_b As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_c As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_d As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_e As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_f As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_g As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_h As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_i As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_j As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_k As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_l As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_m As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_n As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_o As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_p As System.Windows.Forms.Label
+    Friend WithEvents lbl_forgnXchnGL_q As System.Windows.Forms.Label
+    Friend WithEvents TextBox29 As WebControl.WebTextBox
 End Class

@@ -11,40 +11,16 @@ Partial Class frm_ExtractMinutBM
         Dim ToolTip2 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim ToolTip3 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Me.GradientPanel2 = New UIComponents.GradientPanel()
-        Me.lblDesRegistro = New System.Windows.Forms.Label()
-        Me.btnReport = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.ButtonCerca = New System.Windows.Forms.Button()
         Me.GBRicerca = New System.Windows.Forms.GroupBox()
         Me.GrbEstremi = New System.Windows.Forms.GroupBox()
-        Me.lblOggetto = New System.Windows.Forms.Label()
-        Me.cmbTipoRegistro = New WebControl.WebCombo()
         Me.dtCreazioneDal = New System.Windows.Forms.RadioButton()
-        Me.lblIntervento = New System.Windows.Forms.Label()
         Me.dtCreazioneAl = New System.Windows.Forms.RadioButton()
-        Me.DtCreazioneAl_Dal = New System.Windows.Forms.DateTimePicker()
-        Me.dtCreazioneDt_al = New System.Windows.Forms.DateTimePicker()
-        Me.lblAl = New System.Windows.Forms.Label()
-        Me.lblDal = New System.Windows.Forms.Label()
-        Me.txtDataInizioCreazione = New WebControl.WebTextBox()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.txtNrPratica = New WebControl.WebTextBox()
-        Me.Label18 = New System.Windows.Forms.Label()
         Me.Label19 = New System.Windows.Forms.Label()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.Label21 = New System.Windows.Forms.Label()
-        Me.Label22 = New System.Windows.Forms.Label()
-        Me.Label23 = New System.Windows.Forms.Label()
-        Me.Label26 = New System.Windows.Forms.Label()
-        Me.dtAssegnazioneDal = New System.Windows.Forms.DateTimePicker()
-        Me.Label27 = New System.Windows.Forms.Label()
-        Me.DtAssegnazioneAl = New System.Windows.Forms.DateTimePicker()
         Me.GBSearchUtente = New System.Windows.Forms.GroupBox()
-        Me.txtContoLantelix = New WebControl.WebTextBox()
-        Me.ButtonNuovaPratica = New System.Windows.Forms.Button()
-        Me.ButtonEliminaPratica = New System.Windows.Forms.Button()
         Me.GBRigaTrovate = New System.Windows.Forms.GroupBox()
-        Me.LvwDati = New System.Windows.Forms.ListView()
         Me.columnHeader10 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader4 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader5 = New System.Windows.Forms.ColumnHeader()
@@ -55,20 +31,16 @@ Partial Class frm_ExtractMinutBM
         Me.columnHeader7 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader8 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader9 = New System.Windows.Forms.ColumnHeader()
-        Me.btnAnnulla = New System.Windows.Forms.Button()
-        Me.btnSalva = New System.Windows.Forms.Button()
         Me.ChkConNote = New System.Windows.Forms.CheckBox()
         Me.LvwFascicoli = New WebControl.WebListView()
         Me.columnHeader3 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader11 = New System.Windows.Forms.ColumnHeader()
         Me.columnHeader12 = New System.Windows.Forms.ColumnHeader()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItemSeleziona = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuStrip3 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItemAzzera = New System.Windows.Forms.ToolStripMenuItem()
-        Me.btnEsporta = New System.Windows.Forms.Button()
         Me.GradientPanel2.SuspendLayout()
         Me.GBRicerca.SuspendLayout()
         Me.GrbEstremi.SuspendLayout()
@@ -837,10 +809,6 @@ Partial Class frm_ExtractMinutBM
         Me.Controls.Add(Me.cmdCreateD)
         Me.lnkSupport = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.lnkSupport)
-        Me.txtContoLantelix = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtContoLantelix)
-        Me.LvwNote = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.LvwNote)
         Me.Panel2 = New UIComponents.GradientPanel()
         Me.btnMainMeeting = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnMainMeeting)
@@ -1083,105 +1051,30 @@ Partial Class frm_ExtractMinutBM
         Me.Controls.Add(Me.lbl_dirName)
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Button1)
-        Me.lblDesRegistro = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblDesRegistro)
-        Me.btnReport = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnReport)
-        Me.ButtonCerca = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.ButtonCerca)
-        Me.GrbEstremi = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GrbEstremi)
-        Me.GBRicerca = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GBRicerca)
-        Me.GBSearchUtente = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GBSearchUtente)
-        Me.ButtonNuovaPratica = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.ButtonNuovaPratica)
-        Me.ButtonEliminaPratica = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.ButtonEliminaPratica)
-        Me.GBRigaTrovate = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GBRigaTrovate)
-        Me.GB_DettaglioPratica = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GB_DettaglioPratica)
-        Me.lblOggetto = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblOggetto)
-        Me.cmbTipoRegistro = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmbTipoRegistro)
-        Me.dtCreazioneDal = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.dtCreazioneDal)
-        Me.lblIntervento = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblIntervento)
-        Me.dtCreazioneAl = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.dtCreazioneAl)
-        Me.DtCreazioneAl_Dal = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DtCreazioneAl_Dal)
-        Me.dtCreazioneDt_al = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtCreazioneDt_al)
-        Me.lblAl = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblAl)
-        Me.lblDal = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblDal)
-        Me.txtDataInizioCreazione = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtDataInizioCreazione)
-        Me.txtNrPratica = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtNrPratica)
-        Me.Label18 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label18)
-        Me.Label21 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label21)
-        Me.Label22 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label22)
-        Me.Label23 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label23)
-        Me.Label26 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label26)
-        Me.dtAssegnazioneDal = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.dtAssegnazioneDal)
-        Me.Label27 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label27)
-        Me.DtAssegnazioneAl = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DtAssegnazioneAl)
-        Me.LvwDati = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.LvwDati)
-        Me.btnAnnulla = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnAnnulla)
-        Me.btnSalva = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnSalva)
-        Me.ChkConNote = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.ChkConNote)
-        Me.LvwFascicoli = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.LvwFascicoli)
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ContextMenuStrip2 = New System.Windows.Forms.ContextMenuStrip()
-        Me.ToolStripMenuItemSeleziona = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.ToolStripMenuItemSeleziona)
-        Me.ContextMenuStrip3 = New System.Windows.Forms.ContextMenuStrip()
-        Me.ToolStripMenuItemAzzera = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.ToolStripMenuItemAzzera)
-        Me.btnEsporta = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnEsporta)
+        Me.LvBDoc = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.LvBDoc)
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents cmdCreateD As System.Windows.Forms.Button
     Friend WithEvents lnkSupport As System.Windows.Forms.Button
     Friend WithEvents txtContoLantelix As WebControl.WebTextBox
-    Friend WithEvents LvwNote As System.Windows.Forms.ListView
+    Friend WithEvents LvwNote As WebControl.WebListView
     Friend WithEvents lblDesRegistro As System.Windows.Forms.Label
     Friend WithEvents btnReport As System.Windows.Forms.Button
     Friend WithEvents ButtonCerca As System.Windows.Forms.Button
-    Friend WithEvents GrbEstremi As WebControl.WebTextBox
-    Friend WithEvents GBRicerca As WebControl.WebTextBox
-    Friend WithEvents GBSearchUtente As WebControl.WebTextBox
+    Friend WithEvents GrbEstremi As System.Windows.Forms.GroupBox
+    Friend WithEvents GBRicerca As System.Windows.Forms.GroupBox
+    Friend WithEvents GBSearchUtente As System.Windows.Forms.GroupBox
     Friend WithEvents ButtonNuovaPratica As System.Windows.Forms.Button
     Friend WithEvents ButtonEliminaPratica As System.Windows.Forms.Button
-    Friend WithEvents GBRigaTrovate As WebControl.WebTextBox
-    Friend WithEvents GB_DettaglioPratica As WebControl.WebTextBox
+    Friend WithEvents GBRigaTrovate As System.Windows.Forms.GroupBox
+    Friend WithEvents GB_DettaglioPratica As System.Windows.Forms.GroupBox
     Friend WithEvents lblOggetto As System.Windows.Forms.Label
     Friend WithEvents cmbTipoRegistro As WebControl.WebCombo
-    Friend WithEvents dtCreazioneDal As WebControl.WebCheckBox
+    Friend WithEvents dtCreazioneDal As System.Windows.Forms.RadioButton
     Friend WithEvents lblIntervento As System.Windows.Forms.Label
-    Friend WithEvents dtCreazioneAl As WebControl.WebCheckBox
+    Friend WithEvents dtCreazioneAl As System.Windows.Forms.RadioButton
     Friend WithEvents DtCreazioneAl_Dal As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtCreazioneDt_al As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblAl As System.Windows.Forms.Label
@@ -1199,12 +1092,13 @@ Partial Class frm_ExtractMinutBM
     Friend WithEvents LvwDati As System.Windows.Forms.ListView
     Friend WithEvents btnAnnulla As System.Windows.Forms.Button
     Friend WithEvents btnSalva As System.Windows.Forms.Button
-    Friend WithEvents ChkConNote As WebControl.WebCheckBox
-    Friend WithEvents LvwFascicoli As System.Windows.Forms.ListView
+    Friend WithEvents ChkConNote As System.Windows.Forms.CheckBox
+    Friend WithEvents LvwFascicoli As WebControl.WebListView
     Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItemSeleziona As WebControl.WebCheckBox
+    Friend WithEvents ToolStripMenuItemSeleziona As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItemAzzera As WebControl.WebCheckBox
+    Friend WithEvents ToolStripMenuItemAzzera As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnEsporta As System.Windows.Forms.Button
+    Friend WithEvents LvBDoc As System.Windows.Forms.ListView
 End Class

@@ -561,7 +561,325 @@ Partial Class frm_FinancialParameNew
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.btn_confirm = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_confirm)
+        Me.rb_not_con_issue_biz = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rb_not_con_issue_biz)
+        Me.ptotalassets_End = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ptotalassets_End)
+        Me.tabcon_fparameter = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabcon_fparameter)
+        Me.ptotalliabilities_End = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ptotalliabilities_End)
+        Me.p_orig_sum_liabilities_End = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.p_orig_sum_liabilities_End)
+        Me.reg23aaa_con_issue_biz = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.reg23aaa_con_issue_biz)
+        Me.lbl_bs01 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs01)
+        Me.lbl_bs02 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs02)
+        Me.lbl_bs03 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs03)
+        Me.lbl_bs04 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs04)
+        Me.lbl_bs05 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs05)
+        Me.lbl_bs06 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs06)
+        Me.lbl_bs07 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs07)
+        Me.lbl_bs08 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs08)
+        Me.lbl_bs09 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs09)
+        Me.lbl_bs10 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs10)
+        Me.lbl_bs11 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs11)
+        Me.lbl_bs12 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs12)
+        Me.lbl_bs13 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs13)
+        Me.lbl_bs14 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs14)
+        Me.lbl_bs15 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs15)
+        Me.lbl_bs16 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs16)
+        Me.lbl_bs17 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs17)
+        Me.lbl_bs18 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs18)
+        Me.lbl_bs19 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs19)
+        Me.lbl_bs20 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs20)
+        Me.lbl_bs21 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs21)
+        Me.lbl_bs22 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs22)
+        Me.lbl_bs23 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs23)
+        Me.lbl_bs24 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs24)
+        Me.lbl_bs25 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs25)
+        Me.lbl_bs26 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs26)
+        Me.lbl_bs27 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs27)
+        Me.lbl_bs28 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs28)
+        Me.lbl_bs29 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs29)
+        Me.lbl_bs30 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs30)
+        Me.lbl_bs31 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs31)
+        Me.lbl_bs32 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs32)
+        Me.lbl_bs33 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs33)
+        Me.lbl_bs34 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs34)
+        Me.lbl_bs35 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs35)
+        Me.lbl_bs36 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs36)
+        Me.lbl_bs37 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs37)
+        Me.lbl_bs38 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs38)
+        Me.lbl_bs39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs39)
+        Me.lbl_bs40 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs40)
+        Me.lbl_bs41 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs41)
+        Me.lbl_con_issue_biz_remarks = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_con_issue_biz_remarks)
+        Me.lbl_con_issue_biz = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_con_issue_biz)
+        Me.lbl_bs42 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs42)
+        Me.lbl_bs43 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs43)
+        Me.lbl_totalassets = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_totalassets)
+        Me.lbl_totalliabilities = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_totalliabilities)
+        Me.lbl_orig_sum_liabilities = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_orig_sum_liabilities)
+        Me.lbl_bs44 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs44)
+        Me.lbl_bs45 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_bs45)
+        Me.rdo_resnew_A = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_resnew_A)
+        Me.rdo_resnew_D = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_resnew_D)
+        Me.rdo_resnew_B = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_resnew_B)
+        Me.rdo_resnew_C = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_resnew_C)
+        Me.rd_lastyear_c = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.rd_lastyear_c)
+        Me.rd_lastyear_G = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.rd_lastyear_G)
+        Me.rd_lastyear_D = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.rd_lastyear_D)
+        Me.rd_lastyear_E = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.rd_lastyear_E)
+        Me.rdo_afem5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afem5)
+        Me.rdo_afir5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afir5)
+        Me.rdo_afem = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afem)
+        Me.rdo_afir = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afir)
+        Me.rdo_afire = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afire)
+        Me.rdo_afirc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afirc)
+        Me.rdo_afirsh = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_afirsh)
+        Me.rdo_RUIwith = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIwith)
+        Me.rdo_RUIfwith = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIfwith)
+        Me.rdo_RUUwithT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUwithT)
+        Me.rdo_RUUfwithT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUfwithT)
+        Me.rdo_RUIpayin = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIpayin)
+        Me.rdo_RUIfpayin = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIfpayin)
+        Me.rdo_RUUpayinT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUpayinT)
+        Me.rdo_RUUfpayinT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUfpayinT)
+        Me.rdo_RUIpaite = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIpaite)
+        Me.rdo_RUIfpaite = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUIfpaite)
+        Me.rdo_RUUpaiteT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUpaiteT)
+        Me.rdo_RUUfpaiteT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_RUUfpaiteT)
+        Me.rdo_R105ot = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_R105ot)
+        Me.rdo_Rfcurpayt = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_Rfcurpayt)
+        Me.rdo_R106nt = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_R106nt)
+        Me.rdo_paychopv = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paychopv)
+        Me.rdo_paychopf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paychopf)
+        Me.rdo_paychopt = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paychopt)
+        Me.rdo_proceedchov = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_proceedchov)
+        Me.rdo_proceechopf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_proceechopf)
+        Me.rdo_proceechopt = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_proceechopt)
+        Me.rdo_getinover = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_getinover)
+        Me.rdo_getinofoer = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_getinofoer)
+        Me.rdo_getinoev = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_getinoev)
+        Me.rdo_paintollov = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paintollov)
+        Me.rdo_paintollof = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paintollof)
+        Me.rdo_Reclisttermloanf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_Reclisttermloanf)
+        Me.rdolastreclisttermloan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.rdolastreclisttermloan)
+        Me.rdo_paintollot = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paintollot)
+        Me.rdo_paydividenv = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paydividenv)
+        Me.rdo_paydividenf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paydividenf)
+        Me.rdo_paydividenett = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_paydividenett)
+        Me.rdo_noncontrolinter = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_noncontrolinter)
+        Me.rdo_noncontrolinf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_noncontrolinf)
+        Me.ObJc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ObJc)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents btn_confirm As System.Windows.Forms.Button
+    Friend WithEvents rb_not_con_issue_biz As System.Windows.Forms.RadioButton
+    Friend WithEvents ptotalassets_End As WebControl.WebTextBox
+    Friend WithEvents tabcon_fparameter As System.Windows.Forms.TabControl
+    Friend WithEvents ptotalliabilities_End As WebControl.WebTextBox
+    Friend WithEvents p_orig_sum_liabilities_End As WebControl.WebTextBox
+    Friend WithEvents reg23aaa_con_issue_biz As WebControl.WebTextBox
+    Friend WithEvents lbl_bs01 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs02 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs03 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs04 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs05 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs06 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs07 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs08 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs09 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs10 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs13 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs14 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs15 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs17 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs18 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs19 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs20 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs21 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs22 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs23 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs24 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs25 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs26 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs27 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs28 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs29 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs30 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs31 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs32 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs33 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs34 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs35 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs36 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs37 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs38 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs39 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs40 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs41 As System.Windows.Forms.Label
+    Friend WithEvents lbl_con_issue_biz_remarks As System.Windows.Forms.Label
+    Friend WithEvents lbl_con_issue_biz As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs42 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs43 As System.Windows.Forms.Label
+    Friend WithEvents lbl_totalassets As System.Windows.Forms.Label
+    Friend WithEvents lbl_totalliabilities As System.Windows.Forms.Label
+    Friend WithEvents lbl_orig_sum_liabilities As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs44 As System.Windows.Forms.Label
+    Friend WithEvents lbl_bs45 As System.Windows.Forms.Label
+    Friend WithEvents rdo_resnew_A As WebControl.WebRadioButton
+    Friend WithEvents rdo_resnew_D As WebControl.WebRadioButton
+    Friend WithEvents rdo_resnew_B As WebControl.WebRadioButton
+    Friend WithEvents rdo_resnew_C As WebControl.WebRadioButton
+    Friend WithEvents rd_lastyear_c As System.Windows.Forms.CheckBox
+    Friend WithEvents rd_lastyear_G As System.Windows.Forms.CheckBox
+    Friend WithEvents rd_lastyear_D As System.Windows.Forms.CheckBox
+    Friend WithEvents rd_lastyear_E As System.Windows.Forms.CheckBox
+    Friend WithEvents rdo_afem5 As WebControl.WebRadioButton
+    Friend WithEvents rdo_afir5 As WebControl.WebRadioButton
+    Friend WithEvents rdo_afem As WebControl.WebRadioButton
+    Friend WithEvents rdo_afir As WebControl.WebRadioButton
+    Friend WithEvents rdo_afire As WebControl.WebRadioButton
+    Friend WithEvents rdo_afirc As WebControl.WebRadioButton
+    Friend WithEvents rdo_afirsh As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIwith As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIfwith As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUwithT As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUfwithT As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIpayin As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIfpayin As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUpayinT As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUfpayinT As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIpaite As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUIfpaite As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUpaiteT As WebControl.WebRadioButton
+    Friend WithEvents rdo_RUUfpaiteT As WebControl.WebRadioButton
+    Friend WithEvents rdo_R105ot As WebControl.WebRadioButton
+    Friend WithEvents rdo_Rfcurpayt As WebControl.WebRadioButton
+    Friend WithEvents rdo_R106nt As WebControl.WebRadioButton
+    Friend WithEvents rdo_paychopv As WebControl.WebRadioButton
+    Friend WithEvents rdo_paychopf As WebControl.WebRadioButton
+    Friend WithEvents rdo_paychopt As WebControl.WebRadioButton
+    Friend WithEvents rdo_proceedchov As WebControl.WebRadioButton
+    Friend WithEvents rdo_proceechopf As WebControl.WebRadioButton
+    Friend WithEvents rdo_proceechopt As WebControl.WebRadioButton
+    Friend WithEvents rdo_getinover As WebControl.WebRadioButton
+    Friend WithEvents rdo_getinofoer As WebControl.WebRadioButton
+    Friend WithEvents rdo_getinoev As WebControl.WebRadioButton
+    Friend WithEvents rdo_paintollov As WebControl.WebRadioButton
+    Friend WithEvents rdo_paintollof As WebControl.WebRadioButton
+    Friend WithEvents rdo_Reclisttermloanf As WebControl.WebRadioButton
+    Friend WithEvents rdolastreclisttermloan As WebControl.WebTextBox
+    Friend WithEvents rdo_paintollot As WebControl.WebRadioButton
+    Friend WithEvents rdo_paydividenv As WebControl.WebRadioButton
+    Friend WithEvents rdo_paydividenf As WebControl.WebRadioButton
+    Friend WithEvents rdo_paydividenett As WebControl.WebRadioButton
+    Friend WithEvents rdo_noncontrolinter As WebControl.WebRadioButton
+    Friend WithEvents rdo_noncontrolinf As WebControl.WebRadioButton
+    Friend WithEvents ObJc As WebControl.WebTextBox
 End Class

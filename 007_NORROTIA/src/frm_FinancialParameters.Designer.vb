@@ -635,6 +635,16 @@ Partial Class frm_FinancialParameters
         Me.Controls.Add(Me.txt_Param47)
         Me.lbl_Param48 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_Param48)
+        Me.lbl_Param41 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param41)
+        Me.lbl_Param42 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_Param42)
+        Me.rdb_Param42 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Param42)
+        Me.rdb_Param42No = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Param42No)
+        Me.tab_Parameters = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tab_Parameters)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txt_WhereConditionCE As WebControl.WebTextBox
@@ -689,4 +699,10 @@ Partial Class frm_FinancialParameters
     Friend WithEvents lbl_Param47 As System.Windows.Forms.Label
     Friend WithEvents txt_Param47 As WebControl.WebTextBox
     Friend WithEvents lbl_Param48 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param41 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Param42 As System.Windows.Forms.Label
+    Friend WithEvents rdb_Param42 As WebControl.WebRadioButton
+    Friend WithEvents rdb_Param42No As WebControl.WebRadioButton
+    Friend WithEvents tab_Parameters As System.Windows.Forms.TabControl
+    Friend WithEvents frm As frm_wait
 End Class

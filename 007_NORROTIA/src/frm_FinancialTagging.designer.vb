@@ -845,6 +845,76 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.spd_financial_statement)
         Me.ContextMenuStrip5 = New System.Windows.Forms.ContextMenuStrip()
         Me.cms_treegridview_insert_Delete = New System.Windows.Forms.ContextMenuStrip()
+        Me.axframeworknc = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.axframeworknc)
+        Me.dg_details_competitor = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.dg_details_competitor)
+        Me.validStatusList = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.validStatusList)
+        Me.noteOptionList = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.noteOptionList)
+        Me.tranOptionList = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tranOptionList)
+        Me.numCalcList = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.numCalcList)
+        Me.CostumerActionsIDC1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CostumerActionsIDC1)
+        Me.CostumerActionsIDC2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CostumerActionsIDC2)
+        Me.AccountID_ = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.AccountID_)
+        Me.CostumerActionsCC2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CostumerActionsCC2)
+        Me.CostumerCC2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CostumerCC2)
+        Me.Label_TotalEquity = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label_TotalEquity)
+        Me.Label_TotalEquity_frmSteQuiy1 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.Label_TotalEquity_frmSteQuiy1)
+        Me.Treegrid_Main = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.Treegrid_Main)
+        Me.oXBRLTag_CurrentFederalTaxexpenses = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_CurrentFederalTaxexpenses)
+        Me.oXBRLTag_TotalPromotionalItems = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_TotalPromotionalItems)
+        Me.oXBRLTag_ContingentNotToBeEarnedProbability = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_ContingentNotToBeEarnedProbability)
+        Me.oXBRLTag_BrasatiaMaximumLossWillBeIncurred = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_BrasatiaMaximumLossWillBeIncurred)
+        Me.oXBRLTag_webTaxRatesCarriedForward = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_webTaxRatesCarriedForward)
+        Me.oXBRLTag_BrasatiaMinimumLossWillBeIncurred = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_BrasatiaMinimumLossWillBeIncurred)
+        Me.oXBRLTag_BrasatiaProbableTargetForLowerLimitLoss = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.oXBRLTag_BrasatiaProbableTargetForLowerLimitLoss)
+        Me.__n4d7b3ef7300acf70c892d832 = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.__n4d7b3ef7300acf70c892d832)
+        Me.TreeViewManager = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.TreeViewManager)
+        Me.sp_sea = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.sp_sea)
+        Me.Button22 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button22)
+        Me.PoPEdit = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.PoPEdit)
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.Button7)
+        Me.CMBSwap = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CMBSwap)
+        Me.arr_nodeDetail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.arr_nodeDetail)
+        Me.arr_nodeTitle = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.arr_nodeTitle)
+        Me.arr_nodeHead = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.arr_nodeHead)
+        Me.tgvFinancialTag = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.tgvFinancialTag)
+        Me.spdFinancialData = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.spdFinancialData)
+        Me.DSOFramer1 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.DSOFramer1)
+        Me.GetActiveGrid = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.GetActiveGrid)
         Me.ResumeLayout(False)
 
     End Sub
@@ -885,4 +955,39 @@ Partial Class frm_FinancialTagging
     Friend WithEvents spd_financial_statement As AxOWC11.AxSpreadsheet
     Friend WithEvents ContextMenuStrip5 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents cms_treegridview_insert_Delete As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents axframeworknc As AxOWC11.AxSpreadsheet
+    Friend WithEvents dg_details_competitor As AxOWC11.AxSpreadsheet
+    Friend WithEvents validStatusList As WebControl.WebTextBox
+    Friend WithEvents noteOptionList As WebControl.WebTextBox
+    Friend WithEvents tranOptionList As WebControl.WebTextBox
+    Friend WithEvents numCalcList As WebControl.WebTextBox
+    Friend WithEvents CostumerActionsIDC1 As WebControl.WebTextBox
+    Friend WithEvents CostumerActionsIDC2 As WebControl.WebTextBox
+    Friend WithEvents AccountID_ As WebControl.WebTextBox
+    Friend WithEvents CostumerActionsCC2 As WebControl.WebTextBox
+    Friend WithEvents CostumerCC2 As WebControl.WebTextBox
+    Friend WithEvents Label_TotalEquity As System.Windows.Forms.Label
+    Friend WithEvents Label_TotalEquity_frmSteQuiy1 As System.Windows.Forms.Label
+    Friend WithEvents Treegrid_Main As AdvancedDataGridView.TreeGridView
+    Friend WithEvents oXBRLTag_CurrentFederalTaxexpenses As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_TotalPromotionalItems As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_ContingentNotToBeEarnedProbability As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_BrasatiaMaximumLossWillBeIncurred As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_webTaxRatesCarriedForward As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_BrasatiaMinimumLossWillBeIncurred As System.Windows.Forms.DateTimePicker
+    Friend WithEvents oXBRLTag_BrasatiaProbableTargetForLowerLimitLoss As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __n4d7b3ef7300acf70c892d832 As AdvancedDataGridView.TreeGridView
+    Friend WithEvents TreeViewManager As AdvancedDataGridView.TreeGridView
+    Friend WithEvents sp_sea As AxOWC11.AxSpreadsheet
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents PoPEdit As WebControl.WebTextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents CMBSwap As WebControl.WebTextBox
+    Friend WithEvents arr_nodeDetail As WebControl.WebTextBox
+    Friend WithEvents arr_nodeTitle As WebControl.WebTextBox
+    Friend WithEvents arr_nodeHead As WebControl.WebTextBox
+    Friend WithEvents tgvFinancialTag As AdvancedDataGridView.TreeGridView
+    Friend WithEvents spdFinancialData As AxOWC11.AxSpreadsheet
+    Friend WithEvents DSOFramer1 As AxOWC11.AxSpreadsheet
+    Friend WithEvents GetActiveGrid As AxOWC11.AxSpreadsheet
 End Class

@@ -15,52 +15,32 @@ Partial Class frm_FinancialTaggingAOC4
         Me.TLBenh2 = New System.Windows.Forms.TableLayoutPanel()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.SpltC2 = New System.Windows.Forms.SplitContainer()
-        Me.GrpBox3 = New System.Windows.Forms.GroupBox()
         Me.Spreadsheet_ThuyetMinh = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
-        Me.dgr_ThoMo = New AdvancedDataGridView.TreeGridView()
         Me.treeGridColumn2 = New AdvancedDataGridView.TreeGridColumn()
         Me.ms_tm = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.code = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.un_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.btn_Ok = New System.Windows.Forms.Button()
-        Me.lbl_TG = New System.Windows.Forms.Label()
         Me.WebTextBox1 = New WebControl.WebTextBox()
         Me.cmb_tagtype = New WebControl.WebCombo()
-        Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.btn_ImportCoa = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.btn_CTR = New System.Windows.Forms.Button()
-        Me.btn_EditTemplate = New System.Windows.Forms.Button()
         Me.label14 = New System.Windows.Forms.Label()
         Me.label13 = New System.Windows.Forms.Label()
-        Me.lblMasothue = New System.Windows.Forms.Label()
         Me.label9 = New System.Windows.Forms.Label()
-        Me.Lbl_kxv = New System.Windows.Forms.Label()
-        Me.btn_First = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
         Me.Col_ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_Name = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_TagName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_TagValue = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.con_Tagthuyetminh = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.TagTheoChiTieu_Item = New System.Windows.Forms.ToolStripMenuItem()
         Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TạoMớiTenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnu_Add_mst = New System.Windows.Forms.ToolStripMenuItem()
         Me.TagTheoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóaThẻToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GhiChiTietToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóaToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TạoMớiTenToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.optMenuRightTagDinhNghia = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.mnu_xoaTagDN = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnu_dinhnghiatag = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.GradientPanel1.SuspendLayout()
         Me.TLBenh2.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
@@ -748,9 +728,6 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.btnLoadWordDoc)
         Me.btnImportFromExcel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnImportFromExcel)
-        Me.dgr_ThoMo = New AdvancedDataGridView.TreeGridView()
-        Me.Controls.Add(Me.dgr_ThoMo)
-        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.Financial_tag_sheet2 = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.Financial_tag_sheet2)
         Me.AdvancedDataGridView1 = New AdvancedDataGridView.TreeGridView()
@@ -1044,77 +1021,6 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.nrt_file_Selector)
         Me.fpSpread12 = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.fpSpread12)
-        Me.TLBenh2 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.TLBenh2)
-        Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.Controls.Add(Me.Panel1)
-        Me.SpltC2 = New System.Windows.Forms.SplitContainer()
-        Me.Controls.Add(Me.SpltC2)
-        Me.GrpBox3 = New System.Windows.Forms.GroupBox()
-        Me.Controls.Add(Me.GrpBox3)
-        Me.Spreadsheet_ThuyetMinh = New AxOWC11.AxSpreadsheet()
-        Me.Controls.Add(Me.Spreadsheet_ThuyetMinh)
-        Me.ms_tm = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.ms_tm)
-        Me.code = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.code)
-        Me.un_id = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.un_id)
-        Me.treeGridColumn2 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.treeGridColumn2)
-        Me.btn_Ok = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_Ok)
-        Me.lbl_TG = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lbl_TG)
-        Me.btn_ImportCoa = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_ImportCoa)
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.Button1)
-        Me.btn_CTR = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_CTR)
-        Me.btn_EditTemplate = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_EditTemplate)
-        Me.label14 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.label14)
-        Me.lblMasothue = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lblMasothue)
-        Me.Lbl_kxv = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Lbl_kxv)
-        Me.btn_First = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_First)
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.Button2)
-        Me.Col_ID = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Col_ID)
-        Me.Col_Name = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Col_Name)
-        Me.Col_TagName = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Col_TagName)
-        Me.Col_TagValue = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.Col_TagValue)
-        Me.con_Tagthuyetminh = New WebControl.WebCombo()
-        Me.Controls.Add(Me.con_Tagthuyetminh)
-        Me.TagTheoChiTieu_Item = New System.Windows.Forms.ToolStripMenuItem()
-        Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem)
-        Me.TạoMớiTenToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TạoMớiTenToolStripMenuItem)
-        Me.mnu_Add_mst = New System.Windows.Forms.ToolStripMenuItem()
-        Me.TagTheoToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TagTheoToolStripMenuItem)
-        Me.XóaThẻToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.XóaThẻToolStripMenuItem)
-        Me.XóToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.XóToolStripMenuItem)
-        Me.GhiChiTietToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.XóaToolStripMenuItem1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.XóaToolStripMenuItem1)
-        Me.TạoMớiTenToolStripMenuItem1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TạoMớiTenToolStripMenuItem1)
-        Me.optMenuRightTagDinhNghia = New WebControl.WebCombo()
-        Me.Controls.Add(Me.optMenuRightTagDinhNghia)
-        Me.mnu_dinhnghiatag = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnu_xoaTagDN = New System.Windows.Forms.ToolStripMenuItem()
         Me.l_nodeFinTag = New WebControl.WebTextBox()
         Me.Controls.Add(Me.l_nodeFinTag)
         Me.l_nodeChild = New WebControl.WebTextBox()
@@ -1127,6 +1033,22 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.i)
         Me.sectionNode = New WebControl.WebTextBox()
         Me.Controls.Add(Me.sectionNode)
+        Me.xlWorkBook = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.xlWorkBook)
+        Me.VB6 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.VB6)
+        Me.mnt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mnt)
+        Me.dgv_CurrentPeriod = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgv_CurrentPeriod)
+        Me.TV_Task = New AdvancedDataGridView.TreeGridView()
+        Me.Controls.Add(Me.TV_Task)
+        Me.TreeComponent11 = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.TreeComponent11)
+        Me.nrt_file_selector_Mapping = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.nrt_file_selector_Mapping)
+        Me.GetWorksheet = New AxOWC11.AxSpreadsheet()
+        Me.Controls.Add(Me.GetWorksheet)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1193,42 +1115,42 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents TreeMain1 As AdvancedDataGridView.TreeGridView
     Friend WithEvents nrt_file_Selector As AdvancedDataGridView.TreeGridView
     Friend WithEvents fpSpread12 As AxOWC11.AxSpreadsheet
-    Friend WithEvents TLBenh2 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents TLBenh2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents SpltC2 As System.Windows.Forms.SplitContainer
     Friend WithEvents GrpBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents Spreadsheet_ThuyetMinh As AxOWC11.AxSpreadsheet
-    Friend WithEvents ms_tm As GenericDataGridView.GenericDataGridView
-    Friend WithEvents code As GenericDataGridView.GenericDataGridView
-    Friend WithEvents un_id As WebControl.WebTextBox
-    Friend WithEvents treeGridColumn2 As WebControl.WebTextBox
+    Friend WithEvents Spreadsheet_ThuyetMinh As AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet
+    Friend WithEvents ms_tm As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents code As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents un_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents treeGridColumn2 As AdvancedDataGridView.TreeGridColumn
     Friend WithEvents btn_Ok As System.Windows.Forms.Button
     Friend WithEvents lbl_TG As System.Windows.Forms.Label
     Friend WithEvents btn_ImportCoa As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents btn_CTR As System.Windows.Forms.Button
     Friend WithEvents btn_EditTemplate As System.Windows.Forms.Button
-    Friend WithEvents label14 As WebControl.WebTextBox
+    Friend WithEvents label14 As System.Windows.Forms.Label
     Friend WithEvents lblMasothue As System.Windows.Forms.Label
     Friend WithEvents Lbl_kxv As System.Windows.Forms.Label
     Friend WithEvents btn_First As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Col_ID As WebControl.WebTextBox
-    Friend WithEvents Col_Name As WebControl.WebTextBox
-    Friend WithEvents Col_TagName As WebControl.WebTextBox
-    Friend WithEvents Col_TagValue As WebControl.WebTextBox
-    Friend WithEvents con_Tagthuyetminh As WebControl.WebCombo
+    Friend WithEvents Col_ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_Name As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_TagName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_TagValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents con_Tagthuyetminh As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents TagTheoChiTieu_Item As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tỷGiáGhiChúTiêuChuẩnToolStripMenuItem As WebControl.WebTextBox
-    Friend WithEvents TạoMớiTenToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents tỷGiáGhiChúTiêuChuẩnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TạoMớiTenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu_Add_mst As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TagTheoToolStripMenuItem As WebControl.WebTextBox
-    Friend WithEvents XóaThẻToolStripMenuItem As WebControl.WebTextBox
-    Friend WithEvents XóToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents TagTheoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XóaThẻToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XóToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GhiChiTietToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents XóaToolStripMenuItem1 As WebControl.WebTextBox
-    Friend WithEvents TạoMớiTenToolStripMenuItem1 As WebControl.WebTextBox
-    Friend WithEvents optMenuRightTagDinhNghia As WebControl.WebCombo
+    Friend WithEvents XóaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TạoMớiTenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optMenuRightTagDinhNghia As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnu_dinhnghiatag As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnu_xoaTagDN As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents l_nodeFinTag As WebControl.WebTextBox
@@ -1237,4 +1159,13 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents F_BeginningPeriod_TreeNode As WebControl.WebTextBox
     Friend WithEvents i As WebControl.WebCheckBox
     Friend WithEvents sectionNode As WebControl.WebTextBox
+    Friend WithEvents xlWorkBook As AxOWC11.AxSpreadsheet
+    Friend WithEvents VB6 As WebControl.WebCombo
+    Friend WithEvents mnt As WebControl.WebTextBox
+    Friend WithEvents dgv_CurrentPeriod As GenericDataGridView.GenericDataGridView
+    Friend WithEvents frmWaitForm As frm_wait
+    Friend WithEvents TV_Task As AdvancedDataGridView.TreeGridView
+    Friend WithEvents TreeComponent11 As AxOWC11.AxSpreadsheet
+    Friend WithEvents nrt_file_selector_Mapping As AxOWC11.AxSpreadsheet
+    Friend WithEvents GetWorksheet As AxOWC11.AxSpreadsheet
 End Class

@@ -653,6 +653,30 @@ Partial Class frm_Form17
         Me.Controls.Add(Me.txtAutho1OtherNames3)
         Me.txtLegalPerson = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtLegalPerson)
+        Me.cmb_Bank_ADCode = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Bank_ADCode)
+        Me.cmb_InvestorType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_InvestorType)
+        Me.dtp_DateOfRemittance = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateOfRemittance)
+        Me.dtp_DateofService = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_DateofService)
+        Me.DateTimePicker3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker3)
+        Me.txtAppointAddEFillerName1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAppointAddEFillerName1)
+        Me.txtautosufidcl = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtautosufidcl)
+        Me.txtdinnwords = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtdinnwords)
+        Me.txtFinadvisCIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFinadvisCIN)
+        Me.txtfinadvisName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtfinadvisName)
+        Me.txtFinancialadviseraddress = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFinancialadviseraddress)
+        Me.txtFinadvisEmail = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFinadvisEmail)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tab_main As System.Windows.Forms.TabControl
@@ -681,4 +705,16 @@ Partial Class frm_Form17
     Friend WithEvents txtAutho1IndividualsR3 As WebControl.WebTextBox
     Friend WithEvents txtAutho1OtherNames3 As WebControl.WebTextBox
     Friend WithEvents txtLegalPerson As WebControl.WebTextBox
+    Friend WithEvents cmb_Bank_ADCode As WebControl.WebCombo
+    Friend WithEvents cmb_InvestorType As WebControl.WebCombo
+    Friend WithEvents dtp_DateOfRemittance As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_DateofService As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtAppointAddEFillerName1 As WebControl.WebTextBox
+    Friend WithEvents txtautosufidcl As WebControl.WebTextBox
+    Friend WithEvents txtdinnwords As WebControl.WebTextBox
+    Friend WithEvents txtFinadvisCIN As WebControl.WebTextBox
+    Friend WithEvents txtfinadvisName As WebControl.WebTextBox
+    Friend WithEvents txtFinancialadviseraddress As WebControl.WebTextBox
+    Friend WithEvents txtFinadvisEmail As WebControl.WebTextBox
 End Class

@@ -136,7 +136,7 @@ Partial Public Class frm_Form18
     ''' cannot switch away from what the company record says.
     ''' </summary>
     Private Sub loadComapanydata()
-        _CompanyMaster = New CompanyMaster
+        _CompanyMaster = New W23ACBLL.CompanyMaster
 
         _ds_CompanyMaster = _CompanyMaster.GetCompanydata(GCPE.HostComCode)
 

@@ -605,7 +605,151 @@ Partial Class frm_Form18
         Me.Controls.Add(Me.btn_help)
         Me.tlcal00101 = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tlcal00101)
+        Me.txtPinCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPinCode)
+        Me.RdbRoc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RdbRoc)
+        Me.RdbOtherRoc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RdbOtherRoc)
+        Me.WebCmbState = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.WebCmbState)
+        Me.TxtRocAddress = New WebControl.WebCombo()
+        Me.Controls.Add(Me.TxtRocAddress)
+        Me.WebDesignation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WebDesignation)
+        Me.pnlEntry = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlEntry)
+        Me.rb400811 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb400811)
+        Me.rb400826 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb400826)
+        Me.rb400814 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb400814)
+        Me.dtp_006 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_006)
+        Me.dtp_007 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_007)
+        Me.dtp_008 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_008)
+        Me.rb_009_1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_009_1)
+        Me.rb_057 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_057)
+        Me.rb_248 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_248)
+        Me.cmb_010 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_010)
+        Me.cmb_011 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_011)
+        Me.cmb_014 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_014)
+        Me.cmb_012 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_012)
+        Me.cmb_015 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_015)
+        Me.cmb_016 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_016)
+        Me.cmb_017 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_017)
+        Me.txt_019 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_019)
+        Me.txt_020 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_020)
+        Me.txt_021 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_021)
+        Me.cmb_013 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_013)
+        Me.txt_022 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_022)
+        Me.txt_026 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_026)
+        Me.txt_027 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_027)
+        Me.txt_028 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_028)
+        Me.txt_025 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_025)
+        Me.txt_030 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_030)
+        Me.txt_031 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_031)
+        Me.txt_032 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_032)
+        Me.txt_029 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_029)
+        Me.txt_033 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_033)
+        Me.txt_018 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_018)
+        Me.cmb_Exis_Reptype = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Exis_Reptype)
+        Me.txt_rnnum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_rnnum)
+        Me.txt_previousnum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_previousnum)
+        Me.chk_previousnum = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_previousnum)
+        Me.txt_OldSalNum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_OldSalNum)
+        Me.txt_OtherSenderNum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_OtherSenderNum)
+        Me.dt_DpreviousSen = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dt_DpreviousSen)
+        Me.chk_latest = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_latest)
+        Me.dtp_latestyear = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_latestyear)
+        Me.cmb_New_Reptype = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_New_Reptype)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tlcal00101 As System.Windows.Forms.TabControl
+    Friend WithEvents txtPinCode As WebControl.WebTextBox
+    Friend WithEvents RdbRoc As WebControl.WebRadioButton
+    Friend WithEvents RdbOtherRoc As WebControl.WebRadioButton
+    Friend WithEvents WebCmbState As WebControl.WebTextBox
+    Friend WithEvents TxtRocAddress As WebControl.WebCombo
+    Friend WithEvents WebDesignation As WebControl.WebCombo
+    Friend WithEvents pnlEntry As System.Windows.Forms.Panel
+    Friend WithEvents rb400811 As WebControl.WebRadioButton
+    Friend WithEvents rb400826 As WebControl.WebRadioButton
+    Friend WithEvents rb400814 As WebControl.WebRadioButton
+    Friend WithEvents dtp_006 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_007 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_008 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rb_009_1 As WebControl.WebRadioButton
+    Friend WithEvents rb_057 As WebControl.WebRadioButton
+    Friend WithEvents rb_248 As WebControl.WebRadioButton
+    Friend WithEvents cmb_010 As WebControl.WebCombo
+    Friend WithEvents cmb_011 As WebControl.WebCombo
+    Friend WithEvents cmb_014 As WebControl.WebCombo
+    Friend WithEvents cmb_012 As WebControl.WebCombo
+    Friend WithEvents cmb_015 As WebControl.WebCombo
+    Friend WithEvents cmb_016 As WebControl.WebCombo
+    Friend WithEvents cmb_017 As WebControl.WebCombo
+    Friend WithEvents txt_019 As WebControl.WebTextBox
+    Friend WithEvents txt_020 As WebControl.WebTextBox
+    Friend WithEvents txt_021 As WebControl.WebTextBox
+    Friend WithEvents cmb_013 As WebControl.WebCombo
+    Friend WithEvents txt_022 As WebControl.WebTextBox
+    Friend WithEvents txt_026 As WebControl.WebTextBox
+    Friend WithEvents txt_027 As WebControl.WebTextBox
+    Friend WithEvents txt_028 As WebControl.WebTextBox
+    Friend WithEvents txt_025 As WebControl.WebTextBox
+    Friend WithEvents txt_030 As WebControl.WebTextBox
+    Friend WithEvents txt_031 As WebControl.WebTextBox
+    Friend WithEvents txt_032 As WebControl.WebTextBox
+    Friend WithEvents txt_029 As WebControl.WebTextBox
+    Friend WithEvents txt_033 As WebControl.WebTextBox
+    Friend WithEvents txt_018 As WebControl.WebTextBox
+    Friend WithEvents cmb_Exis_Reptype As WebControl.WebCombo
+    Friend WithEvents txt_rnnum As WebControl.WebTextBox
+    Friend WithEvents txt_previousnum As WebControl.WebTextBox
+    Friend WithEvents chk_previousnum As WebControl.WebCheckBox
+    Friend WithEvents txt_OldSalNum As WebControl.WebTextBox
+    Friend WithEvents txt_OtherSenderNum As WebControl.WebTextBox
+    Friend WithEvents dt_DpreviousSen As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk_latest As WebControl.WebCheckBox
+    Friend WithEvents dtp_latestyear As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmb_New_Reptype As WebControl.WebCombo
 End Class

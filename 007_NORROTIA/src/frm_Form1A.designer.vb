@@ -1136,6 +1136,310 @@ Partial Class frm_Form1A
         Me.Controls.Add(Me.rb_desagrupadoxc)
         Me.tabTabProfiles = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tabTabProfiles)
+        Me.rbBagian1SahamDdalam4 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbBagian1SahamDdalam4)
+        Me.rbBagian1SahamDdalam5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbBagian1SahamDdalam5)
+        Me.rbBagian1SahamDdalamTdk5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbBagian1SahamDdalamTdk5)
+        Me.rbBagian1SahamDdalamTdk4 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbBagian1SahamDdalamTdk4)
+        Me.rbAnggaranDasar1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbAnggaranDasar1)
+        Me.rbAnggaranDasar2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbAnggaranDasar2)
+        Me.rbAnggaranDasar3 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbAnggaranDasar3)
+        Me.cmbBagian1JumlahSahamDdalam6Thn = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbBagian1JumlahSahamDdalam6Thn)
+        Me.ComboBox2T1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox2T1)
+        Me.cmbJumlahSahamDdalamMmilikBadan = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbJumlahSahamDdalamMmilikBadan)
+        Me.textboxdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.textboxdd)
+        Me.tbMemlliki = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.tbMemlliki)
+        Me.cmbBagian1JumlahSahamDisetor = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbBagian1JumlahSahamDisetor)
+        Me.RadioButton14 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton14)
+        Me.RadioButton16 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton16)
+        Me.RadioButton11 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton11)
+        Me.RadioButton13 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton13)
+        Me.ComboBox4 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox4)
+        Me.RadioButton12 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton12)
+        Me.RadioButton18 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton18)
+        Me.RadioButton17 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton17)
+        Me.tabctl = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tabctl)
+        Me.RadioButton9 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton9)
+        Me.RadioButton5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton5)
+        Me.RadioButton7 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton7)
+        Me.RadioButton6 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton6)
+        Me.RadioButton15 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton15)
+        Me.RadioButton10 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton10)
+        Me.rb_Nominee = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Nominee)
+        Me.rb_CompanyLtd = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_CompanyLtd)
+        Me.cbo_JobTitle = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_JobTitle)
+        Me.cbo_JobDescAOF = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_JobDescAOF)
+        Me.tcForm1A = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tcForm1A)
+        Me.rb_Officer = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Officer)
+        Me.rb_NonProfitMember = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_NonProfitMember)
+        Me.rb_Representative = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Representative)
+        Me.rb_OtherEntity = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_OtherEntity)
+        Me.rb_ExeDirec = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_ExeDirec)
+        Me.ComboBox45 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox45)
+        Me.ComboBox44 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox44)
+        Me.rdoFS = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoFS)
+        Me.rdoAI = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAI)
+        Me.cmbEI = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbEI)
+        Me.cmbIT = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbIT)
+        Me.rdoNC = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoNC)
+        Me.rdoLT = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoLT)
+        Me.cbo_LCType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_LCType)
+        Me.rdo_IsClassA = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsClassA)
+        Me.rdo_IsUpdate = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsUpdate)
+        Me.cbo_LC = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_LC)
+        Me.tbc_Main = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tbc_Main)
+        Me.rdo_IsClassB = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsClassB)
+        Me.rdo_IsInit = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsInit)
+        Me.rdo_IsDeregister = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsDeregister)
+        Me.rdo_IsNameChange = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsNameChange)
+        Me.rdo_IsVariation = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_IsVariation)
+        Me.RB_noajuste_cabida = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_noajuste_cabida)
+        Me.RB_terreros = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_terreros)
+        Me.RB_ayuntamiento = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_ayuntamiento)
+        Me.RB_sanjuan_membrilla = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_sanjuan_membrilla)
+        Me.RB_san_alcazar = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_san_alcazar)
+        Me.RB_concentrar = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_concentrar)
+        Me.RB_ajuste_cabida = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_ajuste_cabida)
+        Me.Cmb_Info = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_Info)
+        Me.Cmb_formTyp = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_formTyp)
+        Me.Cmb_FormS = New WebControl.WebCombo()
+        Me.Controls.Add(Me.Cmb_FormS)
+        Me.cmb_Purpose_Designation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Purpose_Designation)
+        Me.cmb_state_reg_office_detail = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_state_reg_office_detail)
+        Me.cmb_state_reg_office_detail_One = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_state_reg_office_detail_One)
+        Me.drpChargeInMCA_Activeinall = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.drpChargeInMCA_Activeinall)
+        Me.drpChargeInMCA_Partiallysatisfied = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.drpChargeInMCA_Partiallysatisfied)
+        Me.drpChargeInMCA_Memorandumofsatisfactiononly = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.drpChargeInMCA_Memorandumofsatisfactiononly)
+        Me.drpChargeInMCA_Fullysatisfied = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.drpChargeInMCA_Fullysatisfied)
+        Me.dgPrommember = New WebControl.WebCombo()
+        Me.Controls.Add(Me.dgPrommember)
+        Me.dgDirMaster = New WebControl.WebCombo()
+        Me.Controls.Add(Me.dgDirMaster)
+        Me.txtCP_dutrobiphathanhdechuyendoi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCP_dutrobiphathanhdechuyendoi)
+        Me.txtViTriDeTrenBCDKT_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtViTriDeTrenBCDKT_Truong)
+        Me.txtSoCPDatBanCoSat5PhTongSoCP = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoCPDatBanCoSat5PhTongSoCP)
+        Me.txtCPDaNiemYet = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCPDaNiemYet)
+        Me.txtCPDaHuyNiemYet = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCPDaHuyNiemYet)
+        Me.txtSoLanThayDoiGPKD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoLanThayDoiGPKD_Truong)
+        Me.dataGrid_C = New WebControl.WebCombo()
+        Me.Controls.Add(Me.dataGrid_C)
+        Me.txt_sodong_m = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_sodong_m)
+        Me.lisViewHoatDong = New WebControl.WebCombo()
+        Me.Controls.Add(Me.lisViewHoatDong)
+        Me.chkngaygiaodichtrongky = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkngaygiaodichtrongky)
+        Me.rad_hoatdongdaune_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_hoatdongdaune_c)
+        Me.rad_daudutuhanchele_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_daudutuhanchele_c)
+        Me.cboTenThanhVien = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboTenThanhVien)
+        Me.rad_cpvadoanhthusaukhicp_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_cpvadoanhthusaukhicp_c)
+        Me.cboTheLoaiHoatDong = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboTheLoaiHoatDong)
+        Me.rad_hddtpt_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_hddtpt_c)
+        Me.cboPhuongPhapLapBCLCTT = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboPhuongPhapLapBCLCTT)
+        Me.cboBaoCaoTheoLoaiHinh = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboBaoCaoTheoLoaiHinh)
+        Me.txtMaChungKhoan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMaChungKhoan)
+        Me.rad_baocaoketqua_m = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_baocaoketqua_m)
+        Me.rad_nguoiphutrach_m_Truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_nguoiphutrach_m_Truong)
+        Me.rad_BigFour = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_BigFour)
+        Me.rad_hangkhac_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_hangkhac_c)
+        Me.rad_nopthuetheo_c_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_nopthuetheo_c_truong)
+        Me.rad_nopthuetheo_m_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_nopthuetheo_m_truong)
+        Me.rad_daidien_c_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_daidien_c_truong)
+        Me.radUyQuyen_C = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.radUyQuyen_C)
+        Me.txtEmailLHC_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtEmailLHC_Truong)
+        Me.txtSoLanDieuChinhGPKD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoLanDieuChinhGPKD_Truong)
+        Me.txtWebsiteLHC_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtWebsiteLHC_Truong)
+        Me.txtNgayDieuChinhGanNhatGPKD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNgayDieuChinhGanNhatGPKD_Truong)
+        Me.txtSoGiayPhepThanhLapHD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoGiayPhepThanhLapHD_Truong)
+        Me.txtSoLuongNhanVien_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoLuongNhanVien_Truong)
+        Me.txtNgayCapThanhLapHD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNgayCapThanhLapHD_Truong)
+        Me.txtNganhNgheKinhDoanh_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNganhNgheKinhDoanh_Truong)
+        Me.txtNguoiCapThanhLapHD_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNguoiCapThanhLapHD_Truong)
+        Me.txtVonDieuleDaGopTyDong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtVonDieuleDaGopTyDong)
+        Me.txtNoiDangKyKinhDoanh_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoiDangKyKinhDoanh_Truong)
+        Me.txtTongSoCPDaPhatHanh = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTongSoCPDaPhatHanh)
+        Me.rad_dieugiaotra_m_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_dieugiaotra_m_truong)
+        Me.cboSanGiaoDich = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboSanGiaoDich)
+        Me.rad_chuyengiao_m_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_chuyengiao_m_truong)
+        Me.rad_daugia_c_truong = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_daugia_c_truong)
+        Me.txtTenChungKhoan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtTenChungKhoan)
+        Me.txtSoCPUuDai = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSoCPUuDai)
+        Me.txtMaCoPhieu = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMaCoPhieu)
+        Me.txtSDTLHC_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSDTLHC_Truong)
+        Me.txtFaxLHC_Truong = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFaxLHC_Truong)
+        Me.rad_doichieu_catkc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_doichieu_catkc)
+        Me.rad_dvthucpham_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_dvthucpham_c)
+        Me.rad_nangluongvatlieu_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_nangluongvatlieu_c)
+        Me.rad_cpchuyennodauquyen_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_cpchuyennodauquyen_c)
+        Me.rad_theodanhsachdadang_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_theodanhsachdadang_c)
+        Me.rad_cogiahan_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_cogiahan_c)
+        Me.rad_namgiahan_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_namgiahan_c)
+        Me.rad_phanhuadieu_c = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rad_phanhuadieu_c)
+        Me.cboMaThue = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboMaThue)
+        Me.cboLoaiTien = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboLoaiTien)
+        Me.cboLoaiCoDongPhatHanh = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboLoaiCoDongPhatHanh)
+        Me.WC_Action = New WebControl.WebCombo()
+        Me.Controls.Add(Me.WC_Action)
+        Me.pnlAction = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlAction)
+        Me.radothers = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radothers)
+        Me.radexistingcompany = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radexistingcompany)
+        Me.radothercompany = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radothercompany)
+        Me.radadh = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radadh)
+        Me.radself = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radself)
+        Me.cmbbranchreports = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbbranchreports)
+        Me.txtpan = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtpan)
+        Me.txtformname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtformname)
+        Me.txtothers = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtothers)
+        Me.pnlothers = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pnlothers)
+        Me.radyes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radyes)
+        Me.radno = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radno)
+        Me.radindividual = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radindividual)
+        Me.radrectifydefect = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radrectifydefect)
+        Me.radrevisedreturn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.radrevisedreturn)
+        Me.lblfaceval = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.lblfaceval)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tx_Response As WebControl.WebTextBox
@@ -1178,4 +1482,156 @@ Partial Class frm_Form1A
     Friend WithEvents rb_informativode As WebControl.WebRadioButton
     Friend WithEvents rb_desagrupadoxc As WebControl.WebRadioButton
     Friend WithEvents tabTabProfiles As System.Windows.Forms.TabControl
+    Friend WithEvents rbBagian1SahamDdalam4 As WebControl.WebRadioButton
+    Friend WithEvents rbBagian1SahamDdalam5 As WebControl.WebRadioButton
+    Friend WithEvents rbBagian1SahamDdalamTdk5 As WebControl.WebRadioButton
+    Friend WithEvents rbBagian1SahamDdalamTdk4 As WebControl.WebRadioButton
+    Friend WithEvents rbAnggaranDasar1 As WebControl.WebRadioButton
+    Friend WithEvents rbAnggaranDasar2 As WebControl.WebRadioButton
+    Friend WithEvents rbAnggaranDasar3 As WebControl.WebRadioButton
+    Friend WithEvents cmbBagian1JumlahSahamDdalam6Thn As WebControl.WebCombo
+    Friend WithEvents ComboBox2T1 As WebControl.WebCombo
+    Friend WithEvents cmbJumlahSahamDdalamMmilikBadan As WebControl.WebCombo
+    Friend WithEvents textboxdd As WebControl.WebTextBox
+    Friend WithEvents tbMemlliki As WebControl.WebTextBox
+    Friend WithEvents cmbBagian1JumlahSahamDisetor As WebControl.WebCombo
+    Friend WithEvents RadioButton14 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton16 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton11 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton13 As WebControl.WebRadioButton
+    Friend WithEvents ComboBox4 As WebControl.WebCombo
+    Friend WithEvents RadioButton12 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton18 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton17 As WebControl.WebRadioButton
+    Friend WithEvents tabctl As System.Windows.Forms.TabControl
+    Friend WithEvents RadioButton9 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton5 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton7 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton6 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton15 As WebControl.WebRadioButton
+    Friend WithEvents RadioButton10 As WebControl.WebRadioButton
+    Friend WithEvents rb_Nominee As WebControl.WebRadioButton
+    Friend WithEvents rb_CompanyLtd As WebControl.WebRadioButton
+    Friend WithEvents cbo_JobTitle As WebControl.WebCombo
+    Friend WithEvents cbo_JobDescAOF As WebControl.WebCombo
+    Friend WithEvents tcForm1A As System.Windows.Forms.TabControl
+    Friend WithEvents rb_Officer As WebControl.WebRadioButton
+    Friend WithEvents rb_NonProfitMember As WebControl.WebRadioButton
+    Friend WithEvents rb_Representative As WebControl.WebRadioButton
+    Friend WithEvents rb_OtherEntity As WebControl.WebRadioButton
+    Friend WithEvents rb_ExeDirec As WebControl.WebRadioButton
+    Friend WithEvents ComboBox45 As WebControl.WebCombo
+    Friend WithEvents ComboBox44 As WebControl.WebCombo
+    Friend WithEvents rdoFS As WebControl.WebRadioButton
+    Friend WithEvents rdoAI As WebControl.WebRadioButton
+    Friend WithEvents cmbEI As WebControl.WebCombo
+    Friend WithEvents cmbIT As WebControl.WebCombo
+    Friend WithEvents rdoNC As WebControl.WebRadioButton
+    Friend WithEvents rdoLT As WebControl.WebRadioButton
+    Friend WithEvents cbo_LCType As WebControl.WebCombo
+    Friend WithEvents rdo_IsClassA As WebControl.WebRadioButton
+    Friend WithEvents rdo_IsUpdate As WebControl.WebRadioButton
+    Friend WithEvents cbo_LC As WebControl.WebCombo
+    Friend WithEvents tbc_Main As System.Windows.Forms.TabControl
+    Friend WithEvents rdo_IsClassB As WebControl.WebRadioButton
+    Friend WithEvents rdo_IsInit As WebControl.WebRadioButton
+    Friend WithEvents rdo_IsDeregister As WebControl.WebRadioButton
+    Friend WithEvents rdo_IsNameChange As WebControl.WebRadioButton
+    Friend WithEvents rdo_IsVariation As WebControl.WebRadioButton
+    Friend WithEvents RB_noajuste_cabida As WebControl.WebCheckBox
+    Friend WithEvents RB_terreros As WebControl.WebCheckBox
+    Friend WithEvents RB_ayuntamiento As WebControl.WebCheckBox
+    Friend WithEvents RB_sanjuan_membrilla As WebControl.WebCheckBox
+    Friend WithEvents RB_san_alcazar As WebControl.WebCheckBox
+    Friend WithEvents RB_concentrar As WebControl.WebCheckBox
+    Friend WithEvents RB_ajuste_cabida As WebControl.WebCheckBox
+    Friend WithEvents Cmb_Info As WebControl.WebCombo
+    Friend WithEvents Cmb_formTyp As WebControl.WebCombo
+    Friend WithEvents Cmb_FormS As WebControl.WebCombo
+    Friend WithEvents cmb_Purpose_Designation As WebControl.WebCombo
+    Friend WithEvents cmb_state_reg_office_detail As WebControl.WebCombo
+    Friend WithEvents cmb_state_reg_office_detail_One As WebControl.WebCombo
+    Friend WithEvents drpChargeInMCA_Activeinall As WebControl.WebCheckBox
+    Friend WithEvents drpChargeInMCA_Partiallysatisfied As WebControl.WebCheckBox
+    Friend WithEvents drpChargeInMCA_Memorandumofsatisfactiononly As WebControl.WebCheckBox
+    Friend WithEvents drpChargeInMCA_Fullysatisfied As WebControl.WebCheckBox
+    Friend WithEvents dgPrommember As WebControl.WebCombo
+    Friend WithEvents dgDirMaster As WebControl.WebCombo
+    Friend WithEvents txtCP_dutrobiphathanhdechuyendoi As WebControl.WebTextBox
+    Friend WithEvents txtViTriDeTrenBCDKT_Truong As WebControl.WebTextBox
+    Friend WithEvents txtSoCPDatBanCoSat5PhTongSoCP As WebControl.WebTextBox
+    Friend WithEvents txtCPDaNiemYet As WebControl.WebTextBox
+    Friend WithEvents txtCPDaHuyNiemYet As WebControl.WebTextBox
+    Friend WithEvents txtSoLanThayDoiGPKD_Truong As WebControl.WebTextBox
+    Friend WithEvents dataGrid_C As WebControl.WebCombo
+    Friend WithEvents txt_sodong_m As WebControl.WebTextBox
+    Friend WithEvents lisViewHoatDong As WebControl.WebCombo
+    Friend WithEvents chkngaygiaodichtrongky As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rad_hoatdongdaune_c As WebControl.WebRadioButton
+    Friend WithEvents rad_daudutuhanchele_c As WebControl.WebRadioButton
+    Friend WithEvents cboTenThanhVien As WebControl.WebCombo
+    Friend WithEvents rad_cpvadoanhthusaukhicp_c As WebControl.WebRadioButton
+    Friend WithEvents cboTheLoaiHoatDong As WebControl.WebCombo
+    Friend WithEvents rad_hddtpt_c As WebControl.WebRadioButton
+    Friend WithEvents cboPhuongPhapLapBCLCTT As WebControl.WebCombo
+    Friend WithEvents cboBaoCaoTheoLoaiHinh As WebControl.WebCombo
+    Friend WithEvents txtMaChungKhoan As WebControl.WebTextBox
+    Friend WithEvents rad_baocaoketqua_m As WebControl.WebRadioButton
+    Friend WithEvents rad_nguoiphutrach_m_Truong As WebControl.WebRadioButton
+    Friend WithEvents rad_BigFour As WebControl.WebRadioButton
+    Friend WithEvents rad_hangkhac_c As WebControl.WebRadioButton
+    Friend WithEvents rad_nopthuetheo_c_truong As WebControl.WebRadioButton
+    Friend WithEvents rad_nopthuetheo_m_truong As WebControl.WebRadioButton
+    Friend WithEvents rad_daidien_c_truong As WebControl.WebRadioButton
+    Friend WithEvents radUyQuyen_C As WebControl.WebRadioButton
+    Friend WithEvents txtEmailLHC_Truong As WebControl.WebTextBox
+    Friend WithEvents txtSoLanDieuChinhGPKD_Truong As WebControl.WebTextBox
+    Friend WithEvents txtWebsiteLHC_Truong As WebControl.WebTextBox
+    Friend WithEvents txtNgayDieuChinhGanNhatGPKD_Truong As WebControl.WebTextBox
+    Friend WithEvents txtSoGiayPhepThanhLapHD_Truong As WebControl.WebTextBox
+    Friend WithEvents txtSoLuongNhanVien_Truong As WebControl.WebTextBox
+    Friend WithEvents txtNgayCapThanhLapHD_Truong As WebControl.WebTextBox
+    Friend WithEvents txtNganhNgheKinhDoanh_Truong As WebControl.WebTextBox
+    Friend WithEvents txtNguoiCapThanhLapHD_Truong As WebControl.WebTextBox
+    Friend WithEvents txtVonDieuleDaGopTyDong As WebControl.WebTextBox
+    Friend WithEvents txtNoiDangKyKinhDoanh_Truong As WebControl.WebTextBox
+    Friend WithEvents txtTongSoCPDaPhatHanh As WebControl.WebTextBox
+    Friend WithEvents rad_dieugiaotra_m_truong As WebControl.WebRadioButton
+    Friend WithEvents cboSanGiaoDich As WebControl.WebCombo
+    Friend WithEvents rad_chuyengiao_m_truong As WebControl.WebRadioButton
+    Friend WithEvents rad_daugia_c_truong As WebControl.WebRadioButton
+    Friend WithEvents txtTenChungKhoan As WebControl.WebTextBox
+    Friend WithEvents txtSoCPUuDai As WebControl.WebTextBox
+    Friend WithEvents txtMaCoPhieu As WebControl.WebTextBox
+    Friend WithEvents txtSDTLHC_Truong As WebControl.WebTextBox
+    Friend WithEvents txtFaxLHC_Truong As WebControl.WebTextBox
+    Friend WithEvents rad_doichieu_catkc As WebControl.WebRadioButton
+    Friend WithEvents rad_dvthucpham_c As WebControl.WebRadioButton
+    Friend WithEvents rad_nangluongvatlieu_c As WebControl.WebRadioButton
+    Friend WithEvents rad_cpchuyennodauquyen_c As WebControl.WebRadioButton
+    Friend WithEvents rad_theodanhsachdadang_c As WebControl.WebRadioButton
+    Friend WithEvents rad_cogiahan_c As WebControl.WebRadioButton
+    Friend WithEvents rad_namgiahan_c As WebControl.WebRadioButton
+    Friend WithEvents rad_phanhuadieu_c As WebControl.WebRadioButton
+    Friend WithEvents cboMaThue As WebControl.WebCombo
+    Friend WithEvents cboLoaiTien As WebControl.WebCombo
+    Friend WithEvents cboLoaiCoDongPhatHanh As WebControl.WebCombo
+    Friend WithEvents WC_Action As WebControl.WebCombo
+    Friend WithEvents pnlAction As System.Windows.Forms.Panel
+    Friend WithEvents radothers As WebControl.WebCheckBox
+    Friend WithEvents radexistingcompany As WebControl.WebCheckBox
+    Friend WithEvents radothercompany As WebControl.WebCheckBox
+    Friend WithEvents radadh As WebControl.WebCheckBox
+    Friend WithEvents radself As WebControl.WebCheckBox
+    Friend WithEvents cmbbranchreports As WebControl.WebCombo
+    Friend WithEvents txtpan As WebControl.WebTextBox
+    Friend WithEvents txtformname As WebControl.WebTextBox
+    Friend WithEvents txtothers As WebControl.WebTextBox
+    Friend WithEvents pnlothers As WebControl.WebTextBox
+    Friend WithEvents radyes As WebControl.WebCheckBox
+    Friend WithEvents radno As WebControl.WebCheckBox
+    Friend WithEvents radindividual As WebControl.WebCheckBox
+    Friend WithEvents radrectifydefect As WebControl.WebCheckBox
+    Friend WithEvents radrevisedreturn As WebControl.WebCheckBox
+    Friend WithEvents lblfaceval As WebControl.WebTextBox
 End Class

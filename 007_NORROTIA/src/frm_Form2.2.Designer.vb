@@ -1291,6 +1291,178 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.chk_0093)
         Me.txt_DetailA1 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_DetailA1)
+        Me.TextBoxTotalQualifyingMinutesFaultyEquip = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxTotalQualifyingMinutesFaultyEquip)
+        Me.TextBoxTotalQualifyingMinutes_FacilityFee = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxTotalQualifyingMinutes_FacilityFee)
+        Me.TextBoxTotalInterpreterMinutes = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxTotalInterpreterMinutes)
+        Me.TextBoxMileageminutesTotal_55_56_57 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxMileageminutesTotal_55_56_57)
+        Me.CheckBox_Sick = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Sick)
+        Me.CheckBox_Bereavement = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Bereavement)
+        Me.CheckBox_Personal = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Personal)
+        Me.CheckBox_Jury_Duty = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Jury_Duty)
+        Me.TextBox_FreeRide_Amount = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox_FreeRide_Amount)
+        Me.NoShow = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.NoShow)
+        Me.CheckBox_School_District = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_School_District)
+        Me.No_ID = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.No_ID)
+        Me.CheckBox_Other = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Other)
+        Me.CheckBox_AllStaff = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_AllStaff)
+        Me.CheckBox_Teacher_Aid = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Teacher_Aid)
+        Me.CheckBox_Driver = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox_Driver)
+        Me.TextBoxNoofFacilities_2_2a = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxNoofFacilities_2_2a)
+        Me.TextBoxNoofStaffFacLocations = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxNoofStaffFacLocations)
+        Me.TextBoxTotalStaffFacLocations = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBoxTotalStaffFacLocations)
+        Me.TextBox116 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox116)
+        Me.TextBox115 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox115)
+        Me.TextBox113 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox113)
+        Me.CheckBox1183 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1183)
+        Me.TextBox149 = New System.Windows.Forms.TextBox()
+        Me.Controls.Add(Me.TextBox149)
+        Me.CheckBox1170 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1170)
+        Me.CheckBox1173 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1173)
+        Me.CheckBox1176 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1176)
+        Me.CheckBox1179 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1179)
+        Me.CheckBox1182 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1182)
+        Me.CheckBox1185 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1185)
+        Me.CheckBox1188 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.CheckBox1188)
+        Me.grid_Form2_NonCash = New WebControl.WebCombo()
+        Me.Controls.Add(Me.grid_Form2_NonCash)
+        Me.dtp_Form2_Cash_PassingShrHldrResodt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Form2_Cash_PassingShrHldrResodt)
+        Me.dtp_Form2_NonCash_PassingShrHldrResodt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Form2_NonCash_PassingShrHldrResodt)
+        Me.dtp_Form2_Booking_PassingShrHldrResodt = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Form2_Booking_PassingShrHldrResodt)
+        Me.rdBtn_form2DtlsHavingDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdBtn_form2DtlsHavingDiffRights)
+        Me.CB_Form2_PrefShr = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_PrefShr)
+        Me.CB_Form2_EqShrWithoutDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_EqShrWithoutDiffRights)
+        Me.CB_Form2_EqShrWithDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_EqShrWithDiffRights)
+        Me.CB_Form2_Debentures = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_Debentures)
+        Me.CB_Form2_Cash_PrefShr = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_Cash_PrefShr)
+        Me.CB_Form2_Cash_EqShrWithoutDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_Cash_EqShrWithoutDiffRights)
+        Me.CB_Form2_Cash_EqShrWithDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_Cash_EqShrWithDiffRights)
+        Me.CB_Form2_Cash_Debentures = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_Cash_Debentures)
+        Me.CB_Form2_NonCash_PrefShr = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_NonCash_PrefShr)
+        Me.CB_Form2_NonCash_EqShrWithoutDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_NonCash_EqShrWithoutDiffRights)
+        Me.CB_Form2_NonCash_EqShrWithDiffRights = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_NonCash_EqShrWithDiffRights)
+        Me.CB_Form2_NonCash_Debentures = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CB_Form2_NonCash_Debentures)
+        Me.cboIssueCapital_Base_Form2 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboIssueCapital_Base_Form2)
+        Me.cboListing_of_ShrSecr_Form2 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboListing_of_ShrSecr_Form2)
+        Me.cbo_Form2_Cash_ModeOfPayment_Other_cust = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbo_Form2_Cash_ModeOfPayment_Other_cust)
+        Me.txtBID_att = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBID_att)
+        Me.txtDIN_att = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDIN_att)
+        Me.txtNames_att = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNames_att)
+        Me.txtManag_or_Wholtimedir = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtManag_or_Wholtimedir)
+        Me.txt_Form2_Prefshr1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Prefshr1)
+        Me.txt_Form2_EqShrWithoutDiffRights1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_EqShrWithoutDiffRights1)
+        Me.txt_Form2_EqShrWithDiffRights1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_EqShrWithDiffRights1)
+        Me.txt_Form2_Prefshr2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Prefshr2)
+        Me.txt_Form2_EqShrWithoutDiffRights2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_EqShrWithoutDiffRights2)
+        Me.txt_Form2_Debentures2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Debentures2)
+        Me.txt_Form2_Prefshr3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Prefshr3)
+        Me.txt_Form2_EqShrWithoutDiffRights3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_EqShrWithoutDiffRights3)
+        Me.txt_Form2_EqShrWithDiffRights3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_EqShrWithDiffRights3)
+        Me.txt_Form2_Cash_Prefshr1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr1)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights1)
+        Me.txt_Form2_Cash_EqShrWithDiffRights1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights1)
+        Me.txt_Form2_Cash_Prefshr2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr2)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights2)
+        Me.txt_Form2_Cash_Debentures2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Debentures2)
+        Me.txt_Form2_Cash_Prefshr3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr3)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights3)
+        Me.txt_Form2_Cash_EqShrWithDiffRights3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights3)
+        Me.txt_Form2_Cash_Prefshr4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr4)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights4)
+        Me.txt_Form2_Cash_EqShrWithDiffRights4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights4)
+        Me.txt_Form2_Cash_Debentures4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Debentures4)
+        Me.txt_Form2_Cash_Prefshr5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr5)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights5)
+        Me.txt_Form2_Cash_EqShrWithDiffRights5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights5)
+        Me.txt_Form2_Cash_Debentures5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Debentures5)
+        Me.txt_Form2_Cash_Prefshr6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Prefshr6)
+        Me.txt_Form2_Cash_EqShrWithoutDiffRights6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithoutDiffRights6)
+        Me.txt_Form2_Cash_EqShrWithDiffRights6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights6)
+        Me.txt_Form2_Cash_Debentures6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Form2_Cash_Debentures6)
+        Me.lsvNonCash = New WebControl.WebCombo()
+        Me.Controls.Add(Me.lsvNonCash)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txt_Pa_Co_Sa_Spec_28 As WebControl.WebTextBox
@@ -1392,4 +1564,90 @@ Partial Public Class frm_Form2
     Friend WithEvents chk_0092 As System.Windows.Forms.CheckBox
     Friend WithEvents chk_0093 As System.Windows.Forms.CheckBox
     Friend WithEvents txt_DetailA1 As WebControl.WebTextBox
+    Friend WithEvents TextBoxTotalQualifyingMinutesFaultyEquip As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalQualifyingMinutes_FacilityFee As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalInterpreterMinutes As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxMileageminutesTotal_55_56_57 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox_Sick As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Bereavement As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Personal As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Jury_Duty As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox_FreeRide_Amount As System.Windows.Forms.TextBox
+    Friend WithEvents NoShow As WebControl.WebCheckBox
+    Friend WithEvents CheckBox_School_District As System.Windows.Forms.CheckBox
+    Friend WithEvents No_ID As WebControl.WebCheckBox
+    Friend WithEvents CheckBox_Other As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_AllStaff As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Teacher_Aid As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_Driver As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBoxNoofFacilities_2_2a As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxNoofStaffFacLocations As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTotalStaffFacLocations As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox116 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox115 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox113 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox1183 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox149 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox1170 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1173 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1176 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1179 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1182 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1185 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1188 As System.Windows.Forms.CheckBox
+    Friend WithEvents grid_Form2_NonCash As WebControl.WebCombo
+    Friend WithEvents dtp_Form2_Cash_PassingShrHldrResodt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_Form2_NonCash_PassingShrHldrResodt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_Form2_Booking_PassingShrHldrResodt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdBtn_form2DtlsHavingDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_PrefShr As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_EqShrWithoutDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_EqShrWithDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_Debentures As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_Cash_PrefShr As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_Cash_EqShrWithoutDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_Cash_EqShrWithDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_Cash_Debentures As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_NonCash_PrefShr As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_NonCash_EqShrWithoutDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_NonCash_EqShrWithDiffRights As WebControl.WebCheckBox
+    Friend WithEvents CB_Form2_NonCash_Debentures As WebControl.WebCheckBox
+    Friend WithEvents cboIssueCapital_Base_Form2 As WebControl.WebCombo
+    Friend WithEvents cboListing_of_ShrSecr_Form2 As WebControl.WebCombo
+    Friend WithEvents cbo_Form2_Cash_ModeOfPayment_Other_cust As WebControl.WebCombo
+    Friend WithEvents txtBID_att As WebControl.WebTextBox
+    Friend WithEvents txtDIN_att As WebControl.WebTextBox
+    Friend WithEvents txtNames_att As WebControl.WebTextBox
+    Friend WithEvents txtManag_or_Wholtimedir As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Prefshr1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_EqShrWithoutDiffRights1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_EqShrWithDiffRights1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Prefshr2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_EqShrWithoutDiffRights2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Debentures2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Prefshr3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_EqShrWithoutDiffRights3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_EqShrWithDiffRights3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights1 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Debentures2 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights3 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr4 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights4 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights4 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Debentures4 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr5 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights5 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights5 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Debentures5 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Prefshr6 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights6 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights6 As WebControl.WebTextBox
+    Friend WithEvents txt_Form2_Cash_Debentures6 As WebControl.WebTextBox
+    Friend WithEvents lsvNonCash As WebControl.WebCombo
 End Class

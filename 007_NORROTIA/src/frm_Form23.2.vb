@@ -1982,6 +1982,132 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.RadioButton_SQ7_OmitPassAgreement_No)
         Me.Panel_SQ7_OmitPassAgreement = New WebControl.WebTextBox()
         Me.Controls.Add(Me.Panel_SQ7_OmitPassAgreement)
+        Me.cmbName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbName)
+        Me.cmbDesignationM = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDesignationM)
+        Me.rdoAuditorsReportHmisqualifiedId = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAuditorsReportHmisqualifiedId)
+        Me.rdoAuditorsReportyesDiscloseId = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAuditorsReportyesDiscloseId)
+        Me.rdoAuditorsReportnoDiscloseId = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdoAuditorsReportnoDiscloseId)
+        Me.cboAuditorsReportClearAllid = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboAuditorsReportClearAllid)
+        Me.txtFinancialStatementAdequateDisclosureId = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFinancialStatementAdequateDisclosureId)
+        Me.btnAuditorsReportDateid1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.btnAuditorsReportDateid1)
+        Me.dtpAuditorsReportDateId = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpAuditorsReportDateId)
+        Me.n60f36778672960a29dea1793 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.n60f36778672960a29dea1793)
+        Me.n332078622e9d44ebffd2e1df = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.n332078622e9d44ebffd2e1df)
+        Me.nabaf3907d9d8ae0f0abff3e5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nabaf3907d9d8ae0f0abff3e5)
+        Me.n4a095b18e3bbcbddb68389e0 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n4a095b18e3bbcbddb68389e0)
+        Me.n730cf5cef8fe9097fe1f450c = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n730cf5cef8fe9097fe1f450c)
+        Me.nbd6e29718aa3b7dd0d1df56c = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.nbd6e29718aa3b7dd0d1df56c)
+        Me.n4e354948009000152409650b = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n4e354948009000152409650b)
+        Me.n4d7b3ef7300acf70c892d832 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.n4d7b3ef7300acf70c892d832)
+        Me.ndc0e9c3658a1a3ed1ec94274 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ndc0e9c3658a1a3ed1ec94274)
+        Me.ne707bb0255363ce4af4d59c8 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ne707bb0255363ce4af4d59c8)
+        Me.nf5ced90fd1be73a76a863237 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.nf5ced90fd1be73a76a863237)
+        Me.n8655173af1ec080de2dae0c6 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.n8655173af1ec080de2dae0c6)
+        Me.na8d5dd63fba471ebcb1f3e8f = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.na8d5dd63fba471ebcb1f3e8f)
+        Me.n421dd6c30feb9149b349ae67 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.n421dd6c30feb9149b349ae67)
+        Me.n0c5490ca2f6d61c2d410e790 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.n0c5490ca2f6d61c2d410e790)
+        Me.ne7cf46a078fed4fafd0b5e3a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ne7cf46a078fed4fafd0b5e3a)
+        Me.n2b4c342f5433ebe591a1da77 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.n2b4c342f5433ebe591a1da77)
+        Me.nca358758f6d27e6cf4527293 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nca358758f6d27e6cf4527293)
+        Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n57a811f1ed181bb2fd2786c1)
+        Me.ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ne8546cc76760ca144478fd5a)
+        Me.n2d88972e9536ba54deed37db = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n2d88972e9536ba54deed37db)
+        Me.n067dba1d4cb3765f24fcd163 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.n067dba1d4cb3765f24fcd163)
+        Me.n556fc67dccaa745d4770d698 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.n556fc67dccaa745d4770d698)
+        Me.n3d73c0c831c942c1996ca667 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.n3d73c0c831c942c1996ca667)
+        Me.txt_FR231009 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FR231009)
+        Me.txt_FR231010 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FR231010)
+        Me.txt_FR231011 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FR231011)
+        Me.dtp_FR231012_1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231012_1)
+        Me.txt_FR231013_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FR231013_1)
+        Me.cmb_FR231014 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_FR231014)
+        Me.cmb_FR231015 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_FR231015)
+        Me.dtp_FR231016 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231016)
+        Me.dtp_FR231017 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231017)
+        Me.dtp_FR231018 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231018)
+        Me.dtp_FR231019 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231019)
+        Me.rbn_FR231020_T = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbn_FR231020_T)
+        Me.rbn_FR231020_F = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbn_FR231020_F)
+        Me.cmb_FR231021 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_FR231021)
+        Me.txt_FR231022 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_FR231022)
+        Me.rbn_FR231023_T = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbn_FR231023_T)
+        Me.rbn_FR231023_F = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbn_FR231023_F)
+        Me.dtp_FR231026 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_FR231026)
+        Me.lvw_ReconsilationDetail2 = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_ReconsilationDetail2)
+        Me.lvw_Data_Liquidator_List = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_Data_Liquidator_List)
+        Me.RB_CompleteFinancialStatement = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_CompleteFinancialStatement)
+        Me.RB_FewFinancialStatement = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RB_FewFinancialStatement)
+        Me.Chk_QualifiedOpinion = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Chk_QualifiedOpinion)
+        Me.pnl_QualificationDetails = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnl_QualificationDetails)
+        Me.chk_AsatEnded = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_AsatEnded)
+        Me.chk_AsatBegin = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_AsatBegin)
+        Me.txt_TotalComIncOthChangesValue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_TotalComIncOthChangesValue)
+        Me.txt_TotalComIncOthChanges = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_TotalComIncOthChanges)
+        Me.lvw_LiquidatorChar = New System.Windows.Forms.ListView()
+        Me.Controls.Add(Me.lvw_LiquidatorChar)
+        Me.txt_IndCodeDesc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_IndCodeDesc)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2244,4 +2370,67 @@ Partial Public Class frm_Form23
     Friend WithEvents Panel_ProMeeting As WebControl.WebTextBox
     Friend WithEvents RadioButton_SQ7_OmitPassAgreement_No As WebControl.WebCheckBox
     Friend WithEvents Panel_SQ7_OmitPassAgreement As WebControl.WebTextBox
+    Friend WithEvents cmbName As WebControl.WebCombo
+    Friend WithEvents cmbDesignationM As WebControl.WebCombo
+    Friend WithEvents rdoAuditorsReportHmisqualifiedId As WebControl.WebRadioButton
+    Friend WithEvents rdoAuditorsReportyesDiscloseId As WebControl.WebRadioButton
+    Friend WithEvents rdoAuditorsReportnoDiscloseId As WebControl.WebRadioButton
+    Friend WithEvents cboAuditorsReportClearAllid As WebControl.WebCombo
+    Friend WithEvents txtFinancialStatementAdequateDisclosureId As WebControl.WebTextBox
+    Friend WithEvents btnAuditorsReportDateid1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpAuditorsReportDateId As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n60f36778672960a29dea1793 As WebControl.WebCombo
+    Friend WithEvents n332078622e9d44ebffd2e1df As System.Windows.Forms.TabControl
+    Friend WithEvents nabaf3907d9d8ae0f0abff3e5 As WebControl.WebTextBox
+    Friend WithEvents n4a095b18e3bbcbddb68389e0 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n730cf5cef8fe9097fe1f450c As System.Windows.Forms.DateTimePicker
+    Friend WithEvents nbd6e29718aa3b7dd0d1df56c As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n4e354948009000152409650b As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n4d7b3ef7300acf70c892d832 As WebControl.WebCombo
+    Friend WithEvents ndc0e9c3658a1a3ed1ec94274 As WebControl.WebTextBox
+    Friend WithEvents ne707bb0255363ce4af4d59c8 As WebControl.WebCheckBox
+    Friend WithEvents nf5ced90fd1be73a76a863237 As WebControl.WebCheckBox
+    Friend WithEvents n8655173af1ec080de2dae0c6 As WebControl.WebCombo
+    Friend WithEvents na8d5dd63fba471ebcb1f3e8f As WebControl.WebCheckBox
+    Friend WithEvents n421dd6c30feb9149b349ae67 As WebControl.WebCheckBox
+    Friend WithEvents n0c5490ca2f6d61c2d410e790 As WebControl.WebCombo
+    Friend WithEvents ne7cf46a078fed4fafd0b5e3a As WebControl.WebTextBox
+    Friend WithEvents n2b4c342f5433ebe591a1da77 As WebControl.WebCheckBox
+    Friend WithEvents nca358758f6d27e6cf4527293 As WebControl.WebTextBox
+    Friend WithEvents n57a811f1ed181bb2fd2786c1 As WebControl.WebTextBox
+    Friend WithEvents ne8546cc76760ca144478fd5a As WebControl.WebTextBox
+    Friend WithEvents n2d88972e9536ba54deed37db As WebControl.WebTextBox
+    Friend WithEvents n067dba1d4cb3765f24fcd163 As WebControl.WebTextBox
+    Friend WithEvents n556fc67dccaa745d4770d698 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents n3d73c0c831c942c1996ca667 As WebControl.WebCombo
+    Friend WithEvents txt_FR231009 As WebControl.WebTextBox
+    Friend WithEvents txt_FR231010 As WebControl.WebTextBox
+    Friend WithEvents txt_FR231011 As WebControl.WebTextBox
+    Friend WithEvents dtp_FR231012_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_FR231013_1 As WebControl.WebTextBox
+    Friend WithEvents cmb_FR231014 As WebControl.WebCombo
+    Friend WithEvents cmb_FR231015 As WebControl.WebCombo
+    Friend WithEvents dtp_FR231016 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_FR231017 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_FR231018 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_FR231019 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbn_FR231020_T As WebControl.WebCheckBox
+    Friend WithEvents rbn_FR231020_F As WebControl.WebCheckBox
+    Friend WithEvents cmb_FR231021 As WebControl.WebCombo
+    Friend WithEvents txt_FR231022 As WebControl.WebTextBox
+    Friend WithEvents rbn_FR231023_T As WebControl.WebCheckBox
+    Friend WithEvents rbn_FR231023_F As WebControl.WebCheckBox
+    Friend WithEvents dtp_FR231026 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lvw_ReconsilationDetail2 As System.Windows.Forms.ListView
+    Friend WithEvents lvw_Data_Liquidator_List As System.Windows.Forms.ListView
+    Friend WithEvents RB_CompleteFinancialStatement As WebControl.WebCheckBox
+    Friend WithEvents RB_FewFinancialStatement As WebControl.WebCheckBox
+    Friend WithEvents Chk_QualifiedOpinion As WebControl.WebTextBox
+    Friend WithEvents pnl_QualificationDetails As System.Windows.Forms.Panel
+    Friend WithEvents chk_AsatEnded As WebControl.WebCheckBox
+    Friend WithEvents chk_AsatBegin As WebControl.WebCheckBox
+    Friend WithEvents txt_TotalComIncOthChangesValue As WebControl.WebTextBox
+    Friend WithEvents txt_TotalComIncOthChanges As WebControl.WebTextBox
+    Friend WithEvents lvw_LiquidatorChar As System.Windows.Forms.ListView
+    Friend WithEvents txt_IndCodeDesc As WebControl.WebTextBox
 End Class

@@ -647,6 +647,474 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
         Me.Controls.Add(Me.__nffd2b38b328fe2e10d03587f)
         Me.__ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__ne8546cc76760ca144478fd5a)
+        Me.txt_i_DATE = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.txt_i_DATE)
+        Me.txt_xv_PaidDateOth = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.txt_xv_PaidDateOth)
+        Me.txt_iii6_PanAfter = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iii6_PanAfter)
+        Me.txt_iv_Category = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iv_Category)
+        Me.txt_iv_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iv_Name)
+        Me.txt_iv_PanAfter = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iv_PanAfter)
+        Me.txt_iv_PanOReg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iv_PanOReg)
+        Me.txt_iv_PanSR21 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_iv_PanSR21)
+        Me.txt_xv_PanOth = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xv_PanOth)
+        Me.txt_xv_Category = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xv_Category)
+        Me.txt_xv_Name = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xv_Name)
+        Me.txt_xvii_PanOReg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xvii_PanOReg)
+        Me.txt_xvii_PanAfter = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xvii_PanAfter)
+        Me.txt_xvii_Category = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_xvii_Category)
+        Me.txtBSR43A_7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_7)
+        Me.txtBSR43A_12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_12)
+        Me.txtBSR43A_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_10)
+        Me.txtBSR43A_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_11)
+        Me.txtBSR43A_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_2)
+        Me.txtBSR43A_14 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_14)
+        Me.txtBSR43A_13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_13)
+        Me.txtBSR43A_15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_15)
+        Me.txtBSR43A_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_4)
+        Me.rbutBSR43B_Yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbutBSR43B_Yes)
+        Me.txtBSR43B_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_1)
+        Me.txtBSR43B_7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_7)
+        Me.txtBSR43B_8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_8)
+        Me.txtBSR43B_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_2)
+        Me.txtBSR43B_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_3)
+        Me.txtBSR43B_6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_6)
+        Me.txtBSR43B_5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_5)
+        Me.txtBSR43B_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_4)
+        Me.CalBSR41_From = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.CalBSR41_From)
+        Me.txtBSR43B_9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_9)
+        Me.txtBSR43B_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_10)
+        Me.txtBSR43B_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_11)
+        Me.txtBSR43B_12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43B_12)
+        Me.rbutBSR43C_Yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbutBSR43C_Yes)
+        Me.txtBSR43D_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_4)
+        Me.txtBSR43D_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_10)
+        Me.txtBSR43D_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_11)
+        Me.txtBSR43D_6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_6)
+        Me.txtBSR43D_8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_8)
+        Me.txtBSR43D_5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_5)
+        Me.txtBSR43D_9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_9)
+        Me.txtBSR43D_7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_7)
+        Me.txtBSR43D_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_1)
+        Me.txtBSR43D_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_2)
+        Me.txtBSR43D_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_3)
+        Me.txtBSR43D_12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43D_12)
+        Me.CalBSR42_To = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.CalBSR42_To)
+        Me.rbutBSR43D_Yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbutBSR43D_Yes)
+        Me.txtSRS64_8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_8)
+        Me.txtSRS64_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_10)
+        Me.txtSRS64_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_11)
+        Me.txtSRS64_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_2)
+        Me.txtSRS64_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_3)
+        Me.txtSRS64_6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_6)
+        Me.txtSRS64_5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_5)
+        Me.txtSRS64_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_1)
+        Me.txtSRS64_4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_4)
+        Me.txtSRS64_9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_9)
+        Me.txtSRS64_7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_7)
+        Me.txtSRS64_12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSRS64_12)
+        Me.rbutBSR43A_Yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbutBSR43A_Yes)
+        Me.txtBSR43A_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_1)
+        Me.txtBSR43A_9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_9)
+        Me.txtBSR43A_8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBSR43A_8)
+        Me.txt_issueCostAdvtPublicity_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostAdvtPublicity_Form2_SecAllottedForCash)
+        Me.txt_issueCostUnderwriters_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostUnderwriters_Form2_SecAllottedForCash)
+        Me.txt_issueCostStampDuty_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostStampDuty_Form2_SecAllottedForCash)
+        Me.txt_issueCostMntrgAgencyFees_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostMntrgAgencyFees_Form2_SecAllottedForCash)
+        Me.txt_issueCostTotal_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostTotal_Form2_SecAllottedForCash)
+        Me.txt_estmdIssueCost_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_estmdIssueCost_Form2_SecAllottedForCash)
+        Me.txt_netProcsForStmtOfChngInEquity_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_netProcsForStmtOfChngInEquity_Form2_SecAllottedForCash)
+        Me.txt_custodianID_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_custodianID_Form2_SecAllottedForCash)
+        Me.txt_lastNamePIN1_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lastNamePIN1_Form2_SecAllottedForCash)
+        Me.txt_firstMiddleNameInt1_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_firstMiddleNameInt1_Form2_SecAllottedForCash)
+        Me.txt_citizenshipInt1_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_citizenshipInt1_Form2_SecAllottedForCash)
+        Me.txt_holdersSrno_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_holdersSrno_Form2_SecAllottedForCash)
+        Me.txt_holdersUID2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_holdersUID2_Form2_SecAllottedForCash)
+        Me.txt_paidUpOnEach2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_paidUpOnEach2_Form2_SecAllottedForCash)
+        Me.txt_feesPayableOnEach2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_feesPayableOnEach2_Form2_SecAllottedForCash)
+        Me.txt_from_SRNs_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_from_SRNs_Form2_SecAllottedForCash)
+        Me.txt_netAmountDue2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_netAmountDue2_Form2_SecAllottedForCash)
+        Me.txt_issueCostBrokerage2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostBrokerage2_Form2_SecAllottedForCash)
+        Me.txt_issueCostAdvtPublicity2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostAdvtPublicity2_Form2_SecAllottedForCash)
+        Me.txt_issueCostUnderwriters2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostUnderwriters2_Form2_SecAllottedForCash)
+        Me.txt_issueCostStampDuty2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostStampDuty2_Form2_SecAllottedForCash)
+        Me.txt_issueCostMntrgAgencyFees2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostMntrgAgencyFees2_Form2_SecAllottedForCash)
+        Me.txt_issueCostOthers2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostOthers2_Form2_SecAllottedForCash)
+        Me.txt_issueCostTotal2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostTotal2_Form2_SecAllottedForCash)
+        Me.txt_estmdIssueCost2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_estmdIssueCost2_Form2_SecAllottedForCash)
+        Me.txt_netProcsForStmtOfChngInEquity2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_netProcsForStmtOfChngInEquity2_Form2_SecAllottedForCash)
+        Me.txt_lastNamePIN_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_lastNamePIN_Form2_SecAllottedForCash)
+        Me.txt_firstMiddleNameInt_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_firstMiddleNameInt_Form2_SecAllottedForCash)
+        Me.txt_citizenshipInt_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_citizenshipInt_Form2_SecAllottedForCash)
+        Me.txt_rateOfIssue_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_rateOfIssue_Form2_SecAllottedForCash)
+        Me.txt_securitypremiumPerSecurity_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_securitypremiumPerSecurity_Form2_SecAllottedForCash)
+        Me.txt_noOfSecurities_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_noOfSecurities_Form2_SecAllottedForCash)
+        Me.txt_nominalValueOfShares_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_nominalValueOfShares_Form2_SecAllottedForCash)
+        Me.txt_premiumOnEachSecurity_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_premiumOnEachSecurity_Form2_SecAllottedForCash)
+        Me.txt_totalAllotmntAmt1_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_totalAllotmntAmt1_Form2_SecAllottedForCash)
+        Me.txt_totalAllotmntAmt2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_totalAllotmntAmt2_Form2_SecAllottedForCash)
+        Me.txt_securityPremiumAmt1_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_securityPremiumAmt1_Form2_SecAllottedForCash)
+        Me.txt_securityPremiumAmt2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_securityPremiumAmt2_Form2_SecAllottedForCash)
+        Me.txt_classMultiple_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_classMultiple_Form2_SecAllottedForCash)
+        Me.txt_totalValuePerShare_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_totalValuePerShare_Form2_SecAllottedForCash)
+        Me.txt_noOfSecurities3_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_noOfSecurities3_Form2_SecAllottedForCash)
+        Me.txt_calledUpPerShare_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_calledUpPerShare_Form2_SecAllottedForCash)
+        Me.txt_OthersValuePerShare_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_OthersValuePerShare_Form2_SecAllottedForCash)
+        Me.txt_amountDueCallToday_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_amountDueCallToday_Form2_SecAllottedForCash)
+        Me.txt_securityPremiumPerShare_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_securityPremiumPerShare_Form2_SecAllottedForCash)
+        Me.txt_paidUpOnEach4_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_paidUpOnEach4_Form2_SecAllottedForCash)
+        Me.txt_noOfSecurities4_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_noOfSecurities4_Form2_SecAllottedForCash)
+        Me.txt_classMultiple2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_classMultiple2_Form2_SecAllottedForCash)
+        Me.txt_totalValuePerShare2_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_totalValuePerShare2_Form2_SecAllottedForCash)
+        Me.txt_paidUpOnEach5_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_paidUpOnEach5_Form2_SecAllottedForCash)
+        Me.dtp_dosAllotment = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_dosAllotment)
+        Me.dtp_dosAllotmentSec = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_dosAllotmentSec)
+        Me.rdo_pdWholly_Form2_SecAllottedforCash = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_pdWholly_Form2_SecAllottedforCash)
+        Me.rdo_partlyCalled_Form2_SecAllottedForCash = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_partlyCalled_Form2_SecAllottedForCash)
+        Me.rdo_calledAndPartPaid_Form2_SecAllottedForCash = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_calledAndPartPaid_Form2_SecAllottedForCash)
+        Me.rdo_CallsPaidInAdvance_Form2_SecAllottedForCash = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdo_CallsPaidInAdvance_Form2_SecAllottedForCash)
+        Me.txt_totalno_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_totalno_Form2_SecAllottedForCash)
+        Me.txt_holdersSerialno_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_holdersSerialno_Form2_SecAllottedForCash)
+        Me.txt_holdersUID_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_holdersUID_Form2_SecAllottedForCash)
+        Me.txt_paidUpOnEach_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_paidUpOnEach_Form2_SecAllottedForCash)
+        Me.txt_amountFromSRNs_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_amountFromSRNs_Form2_SecAllottedForCash)
+        Me.txt_netAmountDue_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_netAmountDue_Form2_SecAllottedForCash)
+        Me.txt_issueCostBrokerage_Form2_SecAllottedForCash = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_issueCostBrokerage_Form2_SecAllottedForCash)
+        Me.uc_txt_others9 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others9)
+        Me.uc_txt_Security1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Security1)
+        Me.uc_txt_Prescribed10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed10)
+        Me.uc_txt_Amount_per_Security_of10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Amount_per_Security_of10)
+        Me.uc_txt_Private_placement10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Private_placement10)
+        Me.uc_txt_Employee_Share_Purchase10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Share_Purchase10)
+        Me.uc_txt_Employee_Benefit_Scheme10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Benefit_Scheme10)
+        Me.uc_txt_Conversion_of_warrants10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_warrants10)
+        Me.uc_txt_Conversion_of_debentures10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_debentures10)
+        Me.uc_txt_Conversion_of_loans10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_loans10)
+        Me.uc_txt_others31 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others31)
+        Me.uc_txt_others30 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others30)
+        Me.uc_dt_DealingDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.uc_dt_DealingDate)
+        Me.uc_dt_DateOfMeeting = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.uc_dt_DateOfMeeting)
+        Me.uc_txt_Particaulars_of_the_Statutory = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Particaulars_of_the_Statutory)
+        Me.uc_rb_total = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.uc_rb_total)
+        Me.uc_rb_Partly = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.uc_rb_Partly)
+        Me.uc_rb_yes = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.uc_rb_yes)
+        Me.uc_rb_No = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.uc_rb_No)
+        Me.uc_txt_Amount_On_Which_Stamp_Duty = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Amount_On_Which_Stamp_Duty)
+        Me.uc_txt_Stamp_Duty_Paid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Stamp_Duty_Paid)
+        Me.uc_txt_Assences1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Assences1)
+        Me.uc_txt_Of_allottees_who_have_signed1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Of_allottees_who_have_signed1)
+        Me.uc_txt_US = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_US)
+        Me.uc_txt_US1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_US1)
+        Me.uc_txt_allottees1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_allottees1)
+        Me.uc_txt_US2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_US2)
+        Me.uc_txt_allottees2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_allottees2)
+        Me.uc_txt_Security = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Security)
+        Me.uc_txt_Prescribed = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed)
+        Me.uc_txt_Prescribed_mode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed_mode)
+        Me.uc_txt_Private_placement = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Private_placement)
+        Me.uc_txt_Employee_Share_Purchase = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Share_Purchase)
+        Me.uc_txt_Employee_Benefit_Scheme = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Benefit_Scheme)
+        Me.uc_txt_Employee_Stock_Option_Scheme = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Stock_Option_Scheme)
+        Me.uc_txt_Conversion_of_warrants = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_warrants)
+        Me.uc_txt_Conversion_of_debentures = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_debentures)
+        Me.uc_txt_Conversion_of_loans = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_loans)
+        Me.uc_txt_others3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others3)
+        Me.uc_txt_others2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others2)
+        Me.uc_txt_Prescribed1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed1)
+        Me.uc_txt_Prescribed_mode1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed_mode1)
+        Me.uc_txt_Amount_per_Security_of1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Amount_per_Security_of1)
+        Me.uc_txt_Private_placement1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Private_placement1)
+        Me.uc_txt_Employee_Share_Purchase1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Share_Purchase1)
+        Me.uc_txt_Employee_Benefit_Scheme1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Benefit_Scheme1)
+        Me.uc_txt_Conversion_of_warrants1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_warrants1)
+        Me.uc_txt_Conversion_of_debentures1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_debentures1)
+        Me.uc_txt_Conversion_of_loans1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_loans1)
+        Me.uc_txt_others5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others5)
+        Me.uc_txt_others7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others7)
+        Me.uc_txt_others6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others6)
+        Me.uc_txt_Security2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Security2)
+        Me.uc_txt_Prescribed_mode2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Prescribed_mode2)
+        Me.uc_txt_Amount_per_Security_of2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Amount_per_Security_of2)
+        Me.Uc_txt_Prescribed_mode3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Uc_txt_Prescribed_mode3)
+        Me.uc_txt_Amount_per_Security_of3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Amount_per_Security_of3)
+        Me.uc_txt_Private_placement2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Private_placement2)
+        Me.uc_txt_Employee_Share_Purchase2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Share_Purchase2)
+        Me.uc_txt_Employee_Benefit_Scheme2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Employee_Benefit_Scheme2)
+        Me.uc_txt_Conversion_of_debentures2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_debentures2)
+        Me.uc_txt_Conversion_of_loans2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_Conversion_of_loans2)
+        Me.uc_txt_others8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others8)
+        Me.uc_txt_others10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.uc_txt_others10)
+        Me.txt_No_Type1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_No_Type1)
+        Me.txt_No_Type2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_No_Type2)
+        Me.txt_No_Type3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_No_Type3)
+        Me.txt_Total_Value = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Total_Value)
+        Me.txt_Preference_PerShare = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Preference_PerShare)
+        Me.rbtn_PrefShare = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbtn_PrefShare)
+        Me.txt_No_OfSecuritiesNoncumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_No_OfSecuritiesNoncumm)
+        Me.txt_Per_ShareCapitalNoncumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_ShareCapitalNoncumm)
+        Me.txt_Per_PremiumNoncumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_PremiumNoncumm)
+        Me.txt_Per_ShareCapitalCumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_ShareCapitalCumm)
+        Me.txt_Per_PremiumCumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_PremiumCumm)
+        Me.txt_Per_excessRedeemOrdinary = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_excessRedeemOrdinary)
+        Me.txt_Per_excessRedeemPreference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_excessRedeemPreference)
+        Me.txt_ShareCapitalNoncumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ShareCapitalNoncumm)
+        Me.rbtn_normalshare = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rbtn_normalshare)
+        Me.txt_PremiumNoncumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PremiumNoncumm)
+        Me.txt_ShareCapitalCumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_ShareCapitalCumm)
+        Me.txt_PremiumCumm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_PremiumCumm)
+        Me.txt_excessRedeemOrdinary = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_excessRedeemOrdinary)
+        Me.txt_excessRedeemPreference = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_excessRedeemPreference)
+        Me.txt_Per_Excess = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Per_Excess)
+        Me.__n76041893ded822cad95e7825 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n76041893ded822cad95e7825)
+        Me.__n70e34c863b2cd26829ca7eaf = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n70e34c863b2cd26829ca7eaf)
+        Me.__n434437dd2e551013d4d24b6c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n434437dd2e551013d4d24b6c)
+        Me.__nf038decc242e73ab95e6a7bc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf038decc242e73ab95e6a7bc)
+        Me.__n690ba5b8a42559f61d848e99 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n690ba5b8a42559f61d848e99)
+        Me.__ne707bb0255363ce4af4d59c8 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ne707bb0255363ce4af4d59c8)
+        Me.__n19d2caac5b173e21e7f0e6a7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n19d2caac5b173e21e7f0e6a7)
+        Me.__n5c6037e17112ad2502ced33a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n5c6037e17112ad2502ced33a)
+        Me.__nf9535535516e208e35e9c0e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf9535535516e208e35e9c0e7)
+        Me.__n4a64a107f0cb32536e5bce6c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n4a64a107f0cb32536e5bce6c)
+        Me.__nb0dc5c381a7c21a3fa9fdc2b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nb0dc5c381a7c21a3fa9fdc2b)
+        Me.__nc8375c97ff4de7ffd388c9d4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nc8375c97ff4de7ffd388c9d4)
+        Me.__nd26b715881de3752c4e857a1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
+        Me.__n7a53cc5deb60512f3dacacc7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7a53cc5deb60512f3dacacc7)
+        Me.__n2d88972e9536ba54deed37db = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n2d88972e9536ba54deed37db)
+        Me.__nba3f41a0f9a89d07b7bfb26e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nba3f41a0f9a89d07b7bfb26e)
+        Me.__n3d73c0c831c942c1996ca667 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n3d73c0c831c942c1996ca667)
+        Me.__nf5ced90fd1be73a76a863237 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf5ced90fd1be73a76a863237)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents uc_txt_Amount_per_Security_of As WebControl.WebTextBox
@@ -673,4 +1141,238 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
     Friend WithEvents __n873003201bf934ec46e1bb3e As WebControl.WebTextBox
     Friend WithEvents __nffd2b38b328fe2e10d03587f As WebControl.WebTextBox
     Friend WithEvents __ne8546cc76760ca144478fd5a As WebControl.WebTextBox
+    Friend WithEvents txt_i_DATE As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_xv_PaidDateOth As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_iii6_PanAfter As WebControl.WebTextBox
+    Friend WithEvents txt_iv_Category As WebControl.WebTextBox
+    Friend WithEvents txt_iv_Name As WebControl.WebTextBox
+    Friend WithEvents txt_iv_PanAfter As WebControl.WebTextBox
+    Friend WithEvents txt_iv_PanOReg As WebControl.WebTextBox
+    Friend WithEvents txt_iv_PanSR21 As WebControl.WebTextBox
+    Friend WithEvents txt_xv_PanOth As WebControl.WebTextBox
+    Friend WithEvents txt_xv_Category As WebControl.WebTextBox
+    Friend WithEvents txt_xv_Name As WebControl.WebTextBox
+    Friend WithEvents txt_xvii_PanOReg As WebControl.WebTextBox
+    Friend WithEvents txt_xvii_PanAfter As WebControl.WebTextBox
+    Friend WithEvents txt_xvii_Category As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_7 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_12 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_10 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_11 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_2 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_14 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_13 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_15 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_4 As WebControl.WebTextBox
+    Friend WithEvents rbutBSR43B_Yes As WebControl.WebCheckBox
+    Friend WithEvents txtBSR43B_1 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_7 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_8 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_2 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_3 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_6 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_5 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_4 As WebControl.WebTextBox
+    Friend WithEvents CalBSR41_From As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtBSR43B_9 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_10 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_11 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43B_12 As WebControl.WebTextBox
+    Friend WithEvents rbutBSR43C_Yes As WebControl.WebCheckBox
+    Friend WithEvents txtBSR43D_4 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_10 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_11 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_6 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_8 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_5 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_9 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_7 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_1 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_2 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_3 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43D_12 As WebControl.WebTextBox
+    Friend WithEvents CalBSR42_To As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbutBSR43D_Yes As WebControl.WebCheckBox
+    Friend WithEvents txtSRS64_8 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_10 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_11 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_2 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_3 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_6 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_5 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_1 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_4 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_9 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_7 As WebControl.WebTextBox
+    Friend WithEvents txtSRS64_12 As WebControl.WebTextBox
+    Friend WithEvents rbutBSR43A_Yes As WebControl.WebCheckBox
+    Friend WithEvents txtBSR43A_1 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_9 As WebControl.WebTextBox
+    Friend WithEvents txtBSR43A_8 As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostAdvtPublicity_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostUnderwriters_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostStampDuty_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostMntrgAgencyFees_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostTotal_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_estmdIssueCost_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_netProcsForStmtOfChngInEquity_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_custodianID_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_lastNamePIN1_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_firstMiddleNameInt1_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_citizenshipInt1_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_holdersSrno_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_holdersUID2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_paidUpOnEach2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_feesPayableOnEach2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_from_SRNs_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_netAmountDue2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostBrokerage2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostAdvtPublicity2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostUnderwriters2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostStampDuty2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostMntrgAgencyFees2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostOthers2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostTotal2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_estmdIssueCost2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_netProcsForStmtOfChngInEquity2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_lastNamePIN_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_firstMiddleNameInt_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_citizenshipInt_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_rateOfIssue_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_securitypremiumPerSecurity_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_noOfSecurities_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_nominalValueOfShares_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_premiumOnEachSecurity_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_totalAllotmntAmt1_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_totalAllotmntAmt2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_securityPremiumAmt1_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_securityPremiumAmt2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_classMultiple_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_totalValuePerShare_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_noOfSecurities3_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_calledUpPerShare_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_OthersValuePerShare_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_amountDueCallToday_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_securityPremiumPerShare_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_paidUpOnEach4_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_noOfSecurities4_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_classMultiple2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_totalValuePerShare2_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_paidUpOnEach5_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents dtp_dosAllotment As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_dosAllotmentSec As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdo_pdWholly_Form2_SecAllottedforCash As WebControl.WebRadioButton
+    Friend WithEvents rdo_partlyCalled_Form2_SecAllottedForCash As WebControl.WebRadioButton
+    Friend WithEvents rdo_calledAndPartPaid_Form2_SecAllottedForCash As WebControl.WebRadioButton
+    Friend WithEvents rdo_CallsPaidInAdvance_Form2_SecAllottedForCash As WebControl.WebRadioButton
+    Friend WithEvents txt_totalno_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_holdersSerialno_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_holdersUID_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_paidUpOnEach_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_amountFromSRNs_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_netAmountDue_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents txt_issueCostBrokerage_Form2_SecAllottedForCash As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others9 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Security1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Amount_per_Security_of10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Private_placement10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Share_Purchase10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Benefit_Scheme10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_warrants10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_debentures10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_loans10 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others31 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others30 As WebControl.WebTextBox
+    Friend WithEvents uc_dt_DealingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents uc_dt_DateOfMeeting As System.Windows.Forms.DateTimePicker
+    Friend WithEvents uc_txt_Particaulars_of_the_Statutory As WebControl.WebTextBox
+    Friend WithEvents uc_rb_total As WebControl.WebCheckBox
+    Friend WithEvents uc_rb_Partly As WebControl.WebCheckBox
+    Friend WithEvents uc_rb_yes As WebControl.WebCheckBox
+    Friend WithEvents uc_rb_No As WebControl.WebCheckBox
+    Friend WithEvents uc_txt_Amount_On_Which_Stamp_Duty As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Stamp_Duty_Paid As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Assences1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Of_allottees_who_have_signed1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_US As WebControl.WebTextBox
+    Friend WithEvents uc_txt_US1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_allottees1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_US2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_allottees2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Security As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed_mode As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Private_placement As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Share_Purchase As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Benefit_Scheme As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Stock_Option_Scheme As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_warrants As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_debentures As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_loans As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others3 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed_mode1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Amount_per_Security_of1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Private_placement1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Share_Purchase1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Benefit_Scheme1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_warrants1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_debentures1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_loans1 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others5 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others7 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others6 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Security2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Prescribed_mode2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Amount_per_Security_of2 As WebControl.WebTextBox
+    Friend WithEvents Uc_txt_Prescribed_mode3 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Amount_per_Security_of3 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Private_placement2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Share_Purchase2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Employee_Benefit_Scheme2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_debentures2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_Conversion_of_loans2 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others8 As WebControl.WebTextBox
+    Friend WithEvents uc_txt_others10 As WebControl.WebTextBox
+    Friend WithEvents txt_No_Type1 As WebControl.WebTextBox
+    Friend WithEvents txt_No_Type2 As WebControl.WebTextBox
+    Friend WithEvents txt_No_Type3 As WebControl.WebTextBox
+    Friend WithEvents txt_Total_Value As WebControl.WebTextBox
+    Friend WithEvents txt_Preference_PerShare As WebControl.WebTextBox
+    Friend WithEvents rbtn_PrefShare As WebControl.WebCheckBox
+    Friend WithEvents txt_No_OfSecuritiesNoncumm As WebControl.WebTextBox
+    Friend WithEvents txt_Per_ShareCapitalNoncumm As WebControl.WebTextBox
+    Friend WithEvents txt_Per_PremiumNoncumm As WebControl.WebTextBox
+    Friend WithEvents txt_Per_ShareCapitalCumm As WebControl.WebTextBox
+    Friend WithEvents txt_Per_PremiumCumm As WebControl.WebTextBox
+    Friend WithEvents txt_Per_excessRedeemOrdinary As WebControl.WebTextBox
+    Friend WithEvents txt_Per_excessRedeemPreference As WebControl.WebTextBox
+    Friend WithEvents txt_ShareCapitalNoncumm As WebControl.WebTextBox
+    Friend WithEvents rbtn_normalshare As WebControl.WebCheckBox
+    Friend WithEvents txt_PremiumNoncumm As WebControl.WebTextBox
+    Friend WithEvents txt_ShareCapitalCumm As WebControl.WebTextBox
+    Friend WithEvents txt_PremiumCumm As WebControl.WebTextBox
+    Friend WithEvents txt_excessRedeemOrdinary As WebControl.WebTextBox
+    Friend WithEvents txt_excessRedeemPreference As WebControl.WebTextBox
+    Friend WithEvents txt_Per_Excess As WebControl.WebTextBox
+    Friend WithEvents __n76041893ded822cad95e7825 As WebControl.WebTextBox
+    Friend WithEvents __n70e34c863b2cd26829ca7eaf As WebControl.WebTextBox
+    Friend WithEvents __n434437dd2e551013d4d24b6c As WebControl.WebTextBox
+    Friend WithEvents __nf038decc242e73ab95e6a7bc As WebControl.WebTextBox
+    Friend WithEvents __n690ba5b8a42559f61d848e99 As WebControl.WebTextBox
+    Friend WithEvents __ne707bb0255363ce4af4d59c8 As WebControl.WebTextBox
+    Friend WithEvents __n19d2caac5b173e21e7f0e6a7 As WebControl.WebTextBox
+    Friend WithEvents __n5c6037e17112ad2502ced33a As WebControl.WebTextBox
+    Friend WithEvents __nf9535535516e208e35e9c0e7 As WebControl.WebTextBox
+    Friend WithEvents __n4a64a107f0cb32536e5bce6c As WebControl.WebTextBox
+    Friend WithEvents __nb0dc5c381a7c21a3fa9fdc2b As WebControl.WebTextBox
+    Friend WithEvents __nc8375c97ff4de7ffd388c9d4 As WebControl.WebTextBox
+    Friend WithEvents __nd26b715881de3752c4e857a1 As WebControl.WebTextBox
+    Friend WithEvents __n7a53cc5deb60512f3dacacc7 As WebControl.WebTextBox
+    Friend WithEvents __n2d88972e9536ba54deed37db As WebControl.WebTextBox
+    Friend WithEvents __nba3f41a0f9a89d07b7bfb26e As WebControl.WebTextBox
+    Friend WithEvents __n3d73c0c831c942c1996ca667 As WebControl.WebTextBox
+    Friend WithEvents __nf5ced90fd1be73a76a863237 As WebControl.WebTextBox
 End Class

@@ -1196,16 +1196,6 @@ Partial Class frm_Form32
         Me.__nbeead77994cf573341ec17b5.PerformLayout()
         ' The form's own layout resumes last, after every child container has been resumed,
         ' matching the order in which they were suspended.
-        Me.__nf299791cddd3d6664f667084 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nf299791cddd3d6664f667084)
-        Me.__ndc0e9c3658a1a3ed1ec94274 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__ndc0e9c3658a1a3ed1ec94274)
-        Me.__n2b4c342f5433ebe591a1da77 = New System.Windows.Forms.CheckBox()
-        Me.Controls.Add(Me.__n2b4c342f5433ebe591a1da77)
-        Me.__n01ba4719c80b6fe911b091a7 = New System.Windows.Forms.CheckBox()
-        Me.Controls.Add(Me.__n01ba4719c80b6fe911b091a7)
-        Me.__n83891d7fe85c33e52c8b4e58 = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.__n83891d7fe85c33e52c8b4e58)
         Me.dgv_F12A2 = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.dgv_F12A2)
         Me.rdb_F12A1 = New WebControl.WebRadioButton()
@@ -1400,141 +1390,10 @@ Partial Class frm_Form32
         Me.Controls.Add(Me.btn_attach)
         Me.btn_UplTemp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_UplTemp)
-        Me.__n452ba1ddef80246c48be7690 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n452ba1ddef80246c48be7690)
-        Me.__n9d1e0e2d9459d06523ad13e2 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n9d1e0e2d9459d06523ad13e2)
-        Me.__n4d7b3ef7300acf70c892d832 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n4d7b3ef7300acf70c892d832)
-        Me.__n68aa2e2ee5dff96e3355e6c7 = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.__n68aa2e2ee5dff96e3355e6c7)
-        Me.__nbeead77994cf573341ec17b5 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nbeead77994cf573341ec17b5)
-        Me.__n58f7b0780592032e4d8602a3 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n58f7b0780592032e4d8602a3)
-        Me.__n77adfc95029e73b173f60e55 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n77adfc95029e73b173f60e55)
-        Me.__nbd4fc42a21f1f860a1030e6e = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nbd4fc42a21f1f860a1030e6e)
-        Me.__n1f18d650d205d71d934c3646 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n1f18d650d205d71d934c3646)
-        Me.__ne7cf46a078fed4fafd0b5e3a = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__ne7cf46a078fed4fafd0b5e3a)
-        Me.__nef6cbd2161eaea7943ce8693 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nef6cbd2161eaea7943ce8693)
-        Me.__nd4ea3fc5537ce615543ea44f = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nd4ea3fc5537ce615543ea44f)
-        Me.__nb7586d310e5efb1b7d10a917 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nb7586d310e5efb1b7d10a917)
-        Me.__n7c2f2290b282a9630f38a244 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__n7c2f2290b282a9630f38a244)
-        Me.__n67586e98fad27da0b9968bc0 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n67586e98fad27da0b9968bc0)
-        Me.__nf94d7226f46fe9ddfec9f135 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nf94d7226f46fe9ddfec9f135)
-        Me.__ne77b9a9ae9e30b0dbdb6f510 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__ne77b9a9ae9e30b0dbdb6f510)
-        Me.__n70e34c863b2cd26829ca7eaf = New WebControl.WebCombo()
-        Me.Controls.Add(Me.__n70e34c863b2cd26829ca7eaf)
-        Me.__ndbc1b4c900ffe48d575b5da5 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__ndbc1b4c900ffe48d575b5da5)
-        Me.__n084fed08b978af4d7d196a74 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.__n084fed08b978af4d7d196a74)
-        Me.bdy = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.bdy)
-        Me.__ne52d9c508c502347344d8c07 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.__ne52d9c508c502347344d8c07)
-        Me.__n7a53cc5deb60512f3dacacc7 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__n7a53cc5deb60512f3dacacc7)
-        Me.__nab897fbdedfa502b2d839b6a = New System.ComponentModel.BackgroundWorker()
-        Me.__nf9535535516e208e35e9c0e7 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nf9535535516e208e35e9c0e7)
-        Me.__n4bf5122f344554c53bde2ebb = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n4bf5122f344554c53bde2ebb)
-        Me.beb = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.beb)
-        Me.__nca358758f6d27e6cf4527293 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nca358758f6d27e6cf4527293)
-        Me.__nad406961a6518e07ac4e4003 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nad406961a6518e07ac4e4003)
-        Me.__nc555eab45d08845ae9f10d45 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nc555eab45d08845ae9f10d45)
-        Me.__n4a64a107f0cb32536e5bce6c = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n4a64a107f0cb32536e5bce6c)
         Me.validatingText = New System.Windows.Forms.TextBox()
         Me.Controls.Add(Me.validatingText)
         Me.pRow = New System.Windows.Forms.DataGridViewRow()
         Me.Controls.Add(Me.pRow)
-        Me.__n62c5e5f8411632eb7f39af42 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.__n62c5e5f8411632eb7f39af42)
-        Me.__n8655173af1ec080de2dae0c6 = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
-        Me.__nee9040f65c341855e070ff43 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nee9040f65c341855e070ff43)
-        Me.__nc79b932e1e1da3c0e098e5ad = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nc79b932e1e1da3c0e098e5ad)
-        Me.__n9652595f37edd08c51dfa265 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n9652595f37edd08c51dfa265)
-        Me.__nffe679bb831c95b67dc17819 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nffe679bb831c95b67dc17819)
-        Me.__n36a9e7f1c95b82ffb99743e0 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n36a9e7f1c95b82ffb99743e0)
-        Me.__na12871fee210fb8619291eae = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__na12871fee210fb8619291eae)
-        Me.__n50cff72c8e550546d661ec23 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n50cff72c8e550546d661ec23)
-        Me.__n2f0fd1e89b8de1d57292742e = New WebControl.WebCombo()
-        Me.Controls.Add(Me.__n2f0fd1e89b8de1d57292742e)
-        Me.__n7cb7c4547cf2653590d7a9ac = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n7cb7c4547cf2653590d7a9ac)
-        Me.__n8f11b05da785e43e713d0377 = New WebControl.WebCombo()
-        Me.Controls.Add(Me.__n8f11b05da785e43e713d0377)
-        Me.__ne8546cc76760ca144478fd5a = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__ne8546cc76760ca144478fd5a)
-        Me.__n988af319139bfea146ca2abd = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__n988af319139bfea146ca2abd)
-        Me.__nd2b626dae0c97499d0cc2bdc = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nd2b626dae0c97499d0cc2bdc)
-        Me.__n76041893ded822cad95e7825 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__n76041893ded822cad95e7825)
-        Me.__nd26b715881de3752c4e857a1 = New GenericDataGridView.GenericDataGridView()
-        Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
-        Me.__n5c6037e17112ad2502ced33a = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n5c6037e17112ad2502ced33a)
-        Me.__necabcf9456f655b8133caeb0 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__necabcf9456f655b8133caeb0)
-        Me.__na8b1b4fe0930de4baff9b552 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__na8b1b4fe0930de4baff9b552)
-        Me.__n75046585de3d1d05fdf793a3 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n75046585de3d1d05fdf793a3)
-        Me.__n57a811f1ed181bb2fd2786c1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n57a811f1ed181bb2fd2786c1)
-        Me.__ndf5a59a3fc11519aaa5e9566 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__ndf5a59a3fc11519aaa5e9566)
-        Me.__n4e354948009000152409650b = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n4e354948009000152409650b)
-        Me.__ndffc5883aeb580c84ea339b2 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
-        Me.__n8d7f7d4d96368539325e532f = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n8d7f7d4d96368539325e532f)
-        Me.__nbd6e29718aa3b7dd0d1df56c = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nbd6e29718aa3b7dd0d1df56c)
-        Me.__na352b1a99ea9f8e7a2db9014 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__na352b1a99ea9f8e7a2db9014)
-        Me.__n730cf5cef8fe9097fe1f450c = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n730cf5cef8fe9097fe1f450c)
-        Me.__nddc33e37775dda87f02e504e = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__nddc33e37775dda87f02e504e)
-        Me.__n951a5261ad98036aba4de65a = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n951a5261ad98036aba4de65a)
-        Me.__n4a095b18e3bbcbddb68389e0 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n4a095b18e3bbcbddb68389e0)
-        Me.__n34d9ef9208d1b26bc3c7c614 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n34d9ef9208d1b26bc3c7c614)
-        Me.__n3da5c199770b6698291ece54 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.__n3da5c199770b6698291ece54)
-        Me.bez = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.bez)
         Me.dgv_Dirsdetails = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.dgv_Dirsdetails)
         Me.dgv_AddDirsdetails = New GenericDataGridView.GenericDataGridView()
@@ -1561,14 +1420,26 @@ Partial Class frm_Form32
         Me.Controls.Add(Me.cmbQualificationMD_MenDir)
         Me.cmbDesignationMD_MenDir = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbDesignationMD_MenDir)
+        Me.cmb_F12A031 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_F12A031)
+        Me.dgv_F12A1 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgv_F12A1)
+        Me.cmb_F12A021 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_F12A021)
+        Me.dgv_NonDirDtls = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgv_NonDirDtls)
+        Me.dgv_OthrEntities = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgv_OthrEntities)
+        Me.dgv_chklist = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgv_chklist)
         Me.ResumeLayout(False)
 
     End Sub
 
     Friend WithEvents __nf299791cddd3d6664f667084 As GenericDataGridView.GenericDataGridView
     Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n2b4c342f5433ebe591a1da77 As System.Windows.Forms.CheckBox
-    Friend WithEvents __n01ba4719c80b6fe911b091a7 As System.Windows.Forms.CheckBox
+    Friend WithEvents __n2b4c342f5433ebe591a1da77 As WebControl.WebRadioButton
+    Friend WithEvents __n01ba4719c80b6fe911b091a7 As WebControl.WebRadioButton
     Friend WithEvents __n83891d7fe85c33e52c8b4e58 As System.Windows.Forms.Button
     Friend WithEvents dgv_F12A2 As System.Windows.Forms.DataGridView
     Friend WithEvents rdb_F12A1 As WebControl.WebRadioButton
@@ -1578,74 +1449,74 @@ Partial Class frm_Form32
     Friend WithEvents bgw1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents btnChkToolDir As System.Windows.Forms.Button
     Friend WithEvents btnGib As System.Windows.Forms.Button
-    Friend WithEvents __n452ba1ddef80246c48be7690 As WebControl.WebTextBox
-    Friend WithEvents __n9d1e0e2d9459d06523ad13e2 As WebControl.WebTextBox
-    Friend WithEvents __n4d7b3ef7300acf70c892d832 As WebControl.WebTextBox
+    Friend WithEvents __n452ba1ddef80246c48be7690 As System.Windows.Forms.Label
+    Friend WithEvents __n9d1e0e2d9459d06523ad13e2 As System.Windows.Forms.Label
+    Friend WithEvents __n4d7b3ef7300acf70c892d832 As System.Windows.Forms.Label
     Friend WithEvents __n68aa2e2ee5dff96e3355e6c7 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents __nbeead77994cf573341ec17b5 As WebControl.WebTextBox
-    Friend WithEvents __n58f7b0780592032e4d8602a3 As WebControl.WebTextBox
+    Friend WithEvents __nbeead77994cf573341ec17b5 As System.Windows.Forms.GroupBox
+    Friend WithEvents __n58f7b0780592032e4d8602a3 As System.Windows.Forms.Label
     Friend WithEvents __n77adfc95029e73b173f60e55 As WebControl.WebTextBox
-    Friend WithEvents __nbd4fc42a21f1f860a1030e6e As WebControl.WebTextBox
-    Friend WithEvents __n1f18d650d205d71d934c3646 As WebControl.WebTextBox
-    Friend WithEvents __ne7cf46a078fed4fafd0b5e3a As WebControl.WebTextBox
-    Friend WithEvents __nef6cbd2161eaea7943ce8693 As WebControl.WebTextBox
-    Friend WithEvents __nd4ea3fc5537ce615543ea44f As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __nb7586d310e5efb1b7d10a917 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n7c2f2290b282a9630f38a244 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n67586e98fad27da0b9968bc0 As WebControl.WebTextBox
-    Friend WithEvents __nf94d7226f46fe9ddfec9f135 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __ne77b9a9ae9e30b0dbdb6f510 As WebControl.WebTextBox
-    Friend WithEvents __n70e34c863b2cd26829ca7eaf As WebControl.WebCombo
-    Friend WithEvents __ndbc1b4c900ffe48d575b5da5 As WebControl.WebTextBox
-    Friend WithEvents __n084fed08b978af4d7d196a74 As WebControl.WebCheckBox
-    Friend WithEvents bdy As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __ne52d9c508c502347344d8c07 As WebControl.WebCheckBox
-    Friend WithEvents __n7a53cc5deb60512f3dacacc7 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents __nbd4fc42a21f1f860a1030e6e As System.Windows.Forms.Label
+    Friend WithEvents __n1f18d650d205d71d934c3646 As System.Windows.Forms.Label
+    Friend WithEvents __ne7cf46a078fed4fafd0b5e3a As System.Windows.Forms.Label
+    Friend WithEvents __nef6cbd2161eaea7943ce8693 As System.Windows.Forms.Label
+    Friend WithEvents __nd4ea3fc5537ce615543ea44f As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents __nb7586d310e5efb1b7d10a917 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n7c2f2290b282a9630f38a244 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n67586e98fad27da0b9968bc0 As System.Windows.Forms.Label
+    Friend WithEvents __nf94d7226f46fe9ddfec9f135 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __ne77b9a9ae9e30b0dbdb6f510 As System.Windows.Forms.Label
+    Friend WithEvents __n70e34c863b2cd26829ca7eaf As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents __ndbc1b4c900ffe48d575b5da5 As System.Windows.Forms.Label
+    Friend WithEvents __n084fed08b978af4d7d196a74 As System.Windows.Forms.Button
+    Friend WithEvents bdy As WebControlCS.GroupDataGridView.CalendarColumn
+    Friend WithEvents __ne52d9c508c502347344d8c07 As System.Windows.Forms.Button
+    Friend WithEvents __n7a53cc5deb60512f3dacacc7 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents __nab897fbdedfa502b2d839b6a As System.ComponentModel.BackgroundWorker
-    Friend WithEvents __nf9535535516e208e35e9c0e7 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n4bf5122f344554c53bde2ebb As WebControl.WebTextBox
-    Friend WithEvents beb As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __nca358758f6d27e6cf4527293 As WebControl.WebTextBox
-    Friend WithEvents __nad406961a6518e07ac4e4003 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __nc555eab45d08845ae9f10d45 As WebControl.WebTextBox
-    Friend WithEvents __n4a64a107f0cb32536e5bce6c As WebControl.WebTextBox
+    Friend WithEvents __nf9535535516e208e35e9c0e7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n4bf5122f344554c53bde2ebb As UIComponents.GradientPanel
+    Friend WithEvents beb As WebControlCS.GroupDataGridView.CalendarColumn
+    Friend WithEvents __nca358758f6d27e6cf4527293 As System.Windows.Forms.GroupBox
+    Friend WithEvents __nad406961a6518e07ac4e4003 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __nc555eab45d08845ae9f10d45 As System.Windows.Forms.Label
+    Friend WithEvents __n4a64a107f0cb32536e5bce6c As System.Windows.Forms.Label
     Friend WithEvents validatingText As System.Windows.Forms.TextBox
     Friend WithEvents pRow As System.Windows.Forms.DataGridViewRow
-    Friend WithEvents __n62c5e5f8411632eb7f39af42 As WebControl.WebCheckBox
-    Friend WithEvents __n8655173af1ec080de2dae0c6 As WebControl.WebCheckBox
-    Friend WithEvents __nee9040f65c341855e070ff43 As WebControl.WebTextBox
-    Friend WithEvents __nc79b932e1e1da3c0e098e5ad As WebControl.WebTextBox
-    Friend WithEvents __n9652595f37edd08c51dfa265 As WebControl.WebTextBox
-    Friend WithEvents __nffe679bb831c95b67dc17819 As WebControl.WebTextBox
-    Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As WebControl.WebTextBox
-    Friend WithEvents __na12871fee210fb8619291eae As WebControl.WebTextBox
-    Friend WithEvents __n50cff72c8e550546d661ec23 As WebControl.WebTextBox
+    Friend WithEvents __n62c5e5f8411632eb7f39af42 As System.Windows.Forms.Button
+    Friend WithEvents __n8655173af1ec080de2dae0c6 As System.Windows.Forms.Button
+    Friend WithEvents __nee9040f65c341855e070ff43 As System.Windows.Forms.Label
+    Friend WithEvents __nc79b932e1e1da3c0e098e5ad As System.Windows.Forms.Label
+    Friend WithEvents __n9652595f37edd08c51dfa265 As System.Windows.Forms.Label
+    Friend WithEvents __nffe679bb831c95b67dc17819 As System.Windows.Forms.Label
+    Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As System.Windows.Forms.Label
+    Friend WithEvents __na12871fee210fb8619291eae As System.Windows.Forms.Label
+    Friend WithEvents __n50cff72c8e550546d661ec23 As System.Windows.Forms.Label
     Friend WithEvents __n2f0fd1e89b8de1d57292742e As WebControl.WebCombo
-    Friend WithEvents __n7cb7c4547cf2653590d7a9ac As WebControl.WebTextBox
+    Friend WithEvents __n7cb7c4547cf2653590d7a9ac As System.Windows.Forms.Label
     Friend WithEvents __n8f11b05da785e43e713d0377 As WebControl.WebCombo
-    Friend WithEvents __ne8546cc76760ca144478fd5a As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n988af319139bfea146ca2abd As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n76041893ded822cad95e7825 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __nd26b715881de3752c4e857a1 As GenericDataGridView.GenericDataGridView
-    Friend WithEvents __n5c6037e17112ad2502ced33a As WebControl.WebTextBox
-    Friend WithEvents __necabcf9456f655b8133caeb0 As WebControl.WebTextBox
-    Friend WithEvents __na8b1b4fe0930de4baff9b552 As WebControl.WebTextBox
-    Friend WithEvents __n75046585de3d1d05fdf793a3 As WebControl.WebTextBox
-    Friend WithEvents __n57a811f1ed181bb2fd2786c1 As WebControl.WebTextBox
-    Friend WithEvents __ndf5a59a3fc11519aaa5e9566 As WebControl.WebTextBox
-    Friend WithEvents __n4e354948009000152409650b As WebControl.WebTextBox
-    Friend WithEvents __ndffc5883aeb580c84ea339b2 As WebControl.WebTextBox
-    Friend WithEvents __n8d7f7d4d96368539325e532f As WebControl.WebTextBox
-    Friend WithEvents __nbd6e29718aa3b7dd0d1df56c As WebControl.WebTextBox
-    Friend WithEvents __na352b1a99ea9f8e7a2db9014 As WebControl.WebTextBox
-    Friend WithEvents __n730cf5cef8fe9097fe1f450c As WebControl.WebTextBox
-    Friend WithEvents __nddc33e37775dda87f02e504e As WebControl.WebTextBox
-    Friend WithEvents __n951a5261ad98036aba4de65a As WebControl.WebTextBox
-    Friend WithEvents __n4a095b18e3bbcbddb68389e0 As WebControl.WebTextBox
-    Friend WithEvents __n34d9ef9208d1b26bc3c7c614 As WebControl.WebTextBox
-    Friend WithEvents __n3da5c199770b6698291ece54 As WebControl.WebTextBox
-    Friend WithEvents bez As WebControl.WebTextBox
+    Friend WithEvents __ne8546cc76760ca144478fd5a As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents __n988af319139bfea146ca2abd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n76041893ded822cad95e7825 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents __nd26b715881de3752c4e857a1 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents __n5c6037e17112ad2502ced33a As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __necabcf9456f655b8133caeb0 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __na8b1b4fe0930de4baff9b552 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n75046585de3d1d05fdf793a3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n57a811f1ed181bb2fd2786c1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __ndf5a59a3fc11519aaa5e9566 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n4e354948009000152409650b As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __ndffc5883aeb580c84ea339b2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n8d7f7d4d96368539325e532f As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __nbd6e29718aa3b7dd0d1df56c As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __na352b1a99ea9f8e7a2db9014 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n730cf5cef8fe9097fe1f450c As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __nddc33e37775dda87f02e504e As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n951a5261ad98036aba4de65a As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n4a095b18e3bbcbddb68389e0 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n34d9ef9208d1b26bc3c7c614 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents __n3da5c199770b6698291ece54 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents bez As GenericDataGridView.GenericDataGridView.CalendarColumn
     Friend WithEvents dgv_Dirsdetails As GenericDataGridView.GenericDataGridView
     Friend WithEvents dgv_AddDirsdetails As GenericDataGridView.GenericDataGridView
     Friend WithEvents rbtn_ADWithDIN As WebControl.WebCheckBox
@@ -1659,4 +1530,11 @@ Partial Class frm_Form32
     Friend WithEvents DTPAppntmntOfMD_MenDir As System.Windows.Forms.DateTimePicker
     Friend WithEvents cmbQualificationMD_MenDir As WebControl.WebCombo
     Friend WithEvents cmbDesignationMD_MenDir As WebControl.WebCombo
+    Friend WithEvents fWait As frm_wait
+    Friend WithEvents cmb_F12A031 As WebControl.WebCombo
+    Friend WithEvents dgv_F12A1 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents cmb_F12A021 As WebControl.WebCombo
+    Friend WithEvents dgv_NonDirDtls As GenericDataGridView.GenericDataGridView
+    Friend WithEvents dgv_OthrEntities As GenericDataGridView.GenericDataGridView
+    Friend WithEvents dgv_chklist As GenericDataGridView.GenericDataGridView
 End Class

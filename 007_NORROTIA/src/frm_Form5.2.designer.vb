@@ -1742,6 +1742,286 @@ Partial Class frm_Form5
         Me.Controls.Add(Me.dtpDate4)
         Me.dtpDate5 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtpDate5)
+        Me.NoOfMonths = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.NoOfMonths)
+        Me.cmb_CertAuth = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_CertAuth)
+        Me.txt_BnkByLaw = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_BnkByLaw)
+        Me.chkbx_AuthCap_Chk1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkbx_AuthCap_Chk1)
+        Me.EquityAuth_NoOfEqSharesTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.EquityAuth_NoOfEqSharesTxt)
+        Me.chkbx_AuthCap_Chk2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkbx_AuthCap_Chk2)
+        Me.EquityAuth_NomAllPerEqShareTxt = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.EquityAuth_NomAllPerEqShareTxt)
+        Me.txt_5221_qpfgn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5221_qpfgn)
+        Me.txt_5223_Qppgn_PClen = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5223_Qppgn_PClen)
+        Me.txt_5225_Qprgn_MJeru = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5225_Qprgn_MJeru)
+        Me.txt_5228_Qkmss_LVarla_Jagn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5228_Qkmss_LVarla_Jagn)
+        Me.txt_5231_Qdset_Hankn_Papel = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5231_Qdset_Hankn_Papel)
+        Me.txt_5233_qictr_zlqbd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5233_qictr_zlqbd)
+        Me.txt_5236_Qtipb_Nrsbn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5236_Qtipb_Nrsbn)
+        Me.txt_5240_Qlcmf_Njyws = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5240_Qlcmf_Njyws)
+        Me.txt_128_Fcgnm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_128_Fcgnm)
+        Me.txt_130_Fjfmc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_130_Fjfmc)
+        Me.txt_132_Fbvlx = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_132_Fbvlx)
+        Me.txt_134_Falpg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_134_Falpg)
+        Me.txt_5242_Qfads = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5242_Qfads)
+        Me.txt_5244_Qrgca = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5244_Qrgca)
+        Me.txt_5246_Qsrsx = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5246_Qsrsx)
+        Me.txt_5248_Qttyk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5248_Qttyk)
+        Me.txt_5253_Quhnm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5253_Quhnm)
+        Me.txt_5247_jsrsx = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5247_jsrsx)
+        Me.txt_5249_jtpyk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5249_jtpyk)
+        Me.txt_5251_Juutg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5251_Juutg)
+        Me.txt_5252_Jboeg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5252_Jboeg)
+        Me.txt_5254_Jafbd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5254_Jafbd)
+        Me.txt_5256_Qwyns = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5256_Qwyns)
+        Me.txt_5258_Qxdjk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5258_Qxdjk)
+        Me.txt_5260_Jqfcm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5260_Jqfcm)
+        Me.txt_5262_Jgpqk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5262_Jgpqk)
+        Me.txt_5264_Jddlj = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5264_Jddlj)
+        Me.txt_5266_Jewtu = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5266_Jewtu)
+        Me.txt_5268_Jgxsv = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5268_Jgxsv)
+        Me.txt_5273_Rmrfc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5273_Rmrfc)
+        Me.txt_5169_Poggk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5169_Poggk)
+        Me.txt_5275_Rjxoz = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5275_Rjxoz)
+        Me.txt_5277_Rkyph = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5277_Rkyph)
+        Me.txt_5279_Rlzqj = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5279_Rlzqj)
+        Me.cmb_5188_Mkocc = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_5188_Mkocc)
+        Me.rbtn_5157_Nsoef = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5157_Nsoef)
+        Me.rbtn_5132_Mxnsi = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5132_Mxnsi)
+        Me.txt_5219_Qongs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5219_Qongs)
+        Me.chk_5222_pfgnX = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5222_pfgnX)
+        Me.txt_5255_Qvhxw = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5255_Qvhxw)
+        Me.txt_5257_Qwzeg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5257_Qwzeg)
+        Me.txt_5259_Qxygf = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5259_Qxygf)
+        Me.txt_5261_Qydie = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5261_Qydie)
+        Me.txt_5263_Rplad = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5263_Rplad)
+        Me.txt_5265_Rqcnc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5265_Rqcnc)
+        Me.txt_5267_rrkrl = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5267_rrkrl)
+        Me.txt_5270_Rsmga = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5270_Rsmga)
+        Me.chk_5271_Rklbe = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5271_Rklbe)
+        Me.cmb_5288_Qgysc = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_5288_Qgysc)
+        Me.rbtn_5159_Nlfnf = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5159_Nlfnf)
+        Me.rbtn_5285_Rsser = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5285_Rsser)
+        Me.txt_5297_Rlupy = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5297_Rlupy)
+        Me.cmb_5295_Qnyxx = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_5295_Qnyxx)
+        Me.rbtn_5286_Rsnoa = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5286_Rsnoa)
+        Me.txt_5281_Rmkaq = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5281_Rmkaq)
+        Me.txt_5283_Rncke = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5283_Rncke)
+        Me.txt_5285_Rodxc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5285_Rodxc)
+        Me.chk_5291_dgybe = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5291_dgybe)
+        Me.chk_5279_Rphax = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5279_Rphax)
+        Me.chk_5281_Rqtpg = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5281_Rqtpg)
+        Me.rbtn_5287_Rtsia = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbtn_5287_Rtsia)
+        Me.chk_5283_Rrxnb = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5283_Rrxnb)
+        Me.chk_5302_Rjipn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5302_Rjipn)
+        Me.chk_5303_Rkjqo = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5303_Rkjqo)
+        Me.chk_5304_Rlkrp = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5304_Rlkrp)
+        Me.txt_5174_Pjmrl = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5174_Pjmrl)
+        Me.chk_5305_Rmlsq = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5305_Rmlsq)
+        Me.chk_5306_Rnmtr = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5306_Rnmtr)
+        Me.chk_5307_Ronus = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5307_Ronus)
+        Me.txt_5179_pmion = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5179_pmion)
+        Me.txt_5184_Ppccn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5184_Ppccn)
+        Me.chk_5295_Rwdmg = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5295_Rwdmg)
+        Me.txt_5325_Rnemf = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5325_Rnemf)
+        Me.chk_5311_Rodvg = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5311_Rodvg)
+        Me.chk_5316_Rlixk = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5316_Rlixk)
+        Me.chk_5317_Rmjyl = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5317_Rmjyl)
+        Me.chk_5318_Rnkzm = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5318_Rnkzm)
+        Me.txt_5330_Rpudy = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5330_Rpudy)
+        Me.txt_5331_Rqvey = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5331_Rqvey)
+        Me.txt_5287_Rpeyg = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5287_Rpeyg)
+        Me.txt_5289_Rqfzk = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5289_Rqfzk)
+        Me.txt_5291_Rrgal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5291_Rrgal)
+        Me.txt_5293_Rshbm = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5293_Rshbm)
+        Me.txt_5295_Rstcn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_5295_Rstcn)
+        Me.chk_5320_Rpmcq = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5320_Rpmcq)
+        Me.chk_5321_Rqndr = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chk_5321_Rqndr)
+        Me.__n9429193a40303966886d9f1d = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n9429193a40303966886d9f1d)
+        Me.__n60f36778672960a29dea1793 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n60f36778672960a29dea1793)
+        Me.__n7cb7c4547cf2653590d7a9ac = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7cb7c4547cf2653590d7a9ac)
+        Me.__n83891d7fe85c33e52c8b4e58 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n83891d7fe85c33e52c8b4e58)
+        Me.__nbd4fc42a21f1f860a1030e6e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbd4fc42a21f1f860a1030e6e)
+        Me.__n94b6d7efebcc0a9b91c8b7d4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n94b6d7efebcc0a9b91c8b7d4)
+        Me.__n7eb70257593da06f682a3ddd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7eb70257593da06f682a3ddd)
+        Me.__nb733dd90414d2265835f29ce = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nb733dd90414d2265835f29ce)
+        Me.__n70b8a1eedb165e0b9517ce29 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n70b8a1eedb165e0b9517ce29)
+        Me.__nfa3b026410137a2445d8b01e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nfa3b026410137a2445d8b01e)
+        Me.__nfd298acc3b6e6831c60e2e0e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nfd298acc3b6e6831c60e2e0e)
+        Me.__n167fa3bd837a7c1db48f1fdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n167fa3bd837a7c1db48f1fdd)
+        Me.__nc7b89cfb9abf2c4cb212a484 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.__nc7b89cfb9abf2c4cb212a484)
+        Me.__nd94ad3e9fab9eff7b6322694 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.__nd94ad3e9fab9eff7b6322694)
+        Me.__nca6c6588fa01171b20074034 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nca6c6588fa01171b20074034)
+        Me.__n48986d85f8c0a0601ef7c44a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n48986d85f8c0a0601ef7c44a)
+        Me.__ncde0a477c1bd5d1169068fae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__ncde0a477c1bd5d1169068fae)
+        Me.__n1d862ab0c2c6246bdfa5a7e5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1d862ab0c2c6246bdfa5a7e5)
+        Me.__na5d1bfc41f7c667e3904d7c6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na5d1bfc41f7c667e3904d7c6)
+        Me.txt_tottotalins2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_tottotalins2)
+        Me.Programmatic = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Programmatic)
+        Me.cmb_form5 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_form5)
+        Me.Radio1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Radio1)
+        Me.Radio2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Radio2)
+        Me.Radio3 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Radio3)
+        Me.Radio4 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Radio4)
+        Me.Radio5 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Radio5)
+        Me.dateTimePicker3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateTimePicker3)
+        Me.dateTimePicker6 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateTimePicker6)
+        Me.Button11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Button11)
+        Me.dateTimePicker2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateTimePicker2)
+        Me.RadioButton6 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.RadioButton6)
+        Me.dateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateTimePicker1)
+        Me.dateTimePicker7 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dateTimePicker7)
+        Me.__na7f9045547466ec8dd4ae6db = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__na7f9045547466ec8dd4ae6db)
+        Me.__n2aebe12132ddb192f4a5160f = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n2aebe12132ddb192f4a5160f)
+        Me.__n6d2bae4fd9f6892ec95bdbc8 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n6d2bae4fd9f6892ec95bdbc8)
+        Me.__n05565904fe65aa6c49626e54 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n05565904fe65aa6c49626e54)
+        Me.__naa885d1d2fc9879a4af1d726 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__naa885d1d2fc9879a4af1d726)
+        Me.__n34d9ef9208d1b26bc3c7c614 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n34d9ef9208d1b26bc3c7c614)
+        Me.cboItem1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboItem1)
+        Me.dtpDate6 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate6)
+        Me.dtpDate7 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate7)
+        Me.dtpDate8 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate8)
+        Me.dtpDate9 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate9)
+        Me.dtpDate10 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate10)
+        Me.dtpDate11 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpDate11)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents dtpDate1 As System.Windows.Forms.DateTimePicker
@@ -1749,4 +2029,144 @@ Partial Class frm_Form5
     Friend WithEvents dtpDate3 As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpDate4 As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpDate5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents NoOfMonths As WebControl.WebTextBox
+    Friend WithEvents cmb_CertAuth As WebControl.WebCombo
+    Friend WithEvents txt_BnkByLaw As WebControl.WebTextBox
+    Friend WithEvents chkbx_AuthCap_Chk1 As WebControl.WebCheckBox
+    Friend WithEvents EquityAuth_NoOfEqSharesTxt As WebControl.WebTextBox
+    Friend WithEvents chkbx_AuthCap_Chk2 As WebControl.WebCheckBox
+    Friend WithEvents EquityAuth_NomAllPerEqShareTxt As WebControl.WebTextBox
+    Friend WithEvents txt_5221_qpfgn As WebControl.WebTextBox
+    Friend WithEvents txt_5223_Qppgn_PClen As WebControl.WebTextBox
+    Friend WithEvents txt_5225_Qprgn_MJeru As WebControl.WebTextBox
+    Friend WithEvents txt_5228_Qkmss_LVarla_Jagn As WebControl.WebTextBox
+    Friend WithEvents txt_5231_Qdset_Hankn_Papel As WebControl.WebTextBox
+    Friend WithEvents txt_5233_qictr_zlqbd As WebControl.WebTextBox
+    Friend WithEvents txt_5236_Qtipb_Nrsbn As WebControl.WebTextBox
+    Friend WithEvents txt_5240_Qlcmf_Njyws As WebControl.WebTextBox
+    Friend WithEvents txt_128_Fcgnm As WebControl.WebTextBox
+    Friend WithEvents txt_130_Fjfmc As WebControl.WebTextBox
+    Friend WithEvents txt_132_Fbvlx As WebControl.WebTextBox
+    Friend WithEvents txt_134_Falpg As WebControl.WebTextBox
+    Friend WithEvents txt_5242_Qfads As WebControl.WebTextBox
+    Friend WithEvents txt_5244_Qrgca As WebControl.WebTextBox
+    Friend WithEvents txt_5246_Qsrsx As WebControl.WebTextBox
+    Friend WithEvents txt_5248_Qttyk As WebControl.WebTextBox
+    Friend WithEvents txt_5253_Quhnm As WebControl.WebTextBox
+    Friend WithEvents txt_5247_jsrsx As WebControl.WebTextBox
+    Friend WithEvents txt_5249_jtpyk As WebControl.WebTextBox
+    Friend WithEvents txt_5251_Juutg As WebControl.WebTextBox
+    Friend WithEvents txt_5252_Jboeg As WebControl.WebTextBox
+    Friend WithEvents txt_5254_Jafbd As WebControl.WebTextBox
+    Friend WithEvents txt_5256_Qwyns As WebControl.WebTextBox
+    Friend WithEvents txt_5258_Qxdjk As WebControl.WebTextBox
+    Friend WithEvents txt_5260_Jqfcm As WebControl.WebTextBox
+    Friend WithEvents txt_5262_Jgpqk As WebControl.WebTextBox
+    Friend WithEvents txt_5264_Jddlj As WebControl.WebTextBox
+    Friend WithEvents txt_5266_Jewtu As WebControl.WebTextBox
+    Friend WithEvents txt_5268_Jgxsv As WebControl.WebTextBox
+    Friend WithEvents txt_5273_Rmrfc As WebControl.WebTextBox
+    Friend WithEvents txt_5169_Poggk As WebControl.WebTextBox
+    Friend WithEvents txt_5275_Rjxoz As WebControl.WebTextBox
+    Friend WithEvents txt_5277_Rkyph As WebControl.WebTextBox
+    Friend WithEvents txt_5279_Rlzqj As WebControl.WebTextBox
+    Friend WithEvents cmb_5188_Mkocc As WebControl.WebCombo
+    Friend WithEvents rbtn_5157_Nsoef As WebControl.WebRadioButton
+    Friend WithEvents rbtn_5132_Mxnsi As WebControl.WebRadioButton
+    Friend WithEvents txt_5219_Qongs As WebControl.WebTextBox
+    Friend WithEvents chk_5222_pfgnX As WebControl.WebCheckBox
+    Friend WithEvents txt_5255_Qvhxw As WebControl.WebTextBox
+    Friend WithEvents txt_5257_Qwzeg As WebControl.WebTextBox
+    Friend WithEvents txt_5259_Qxygf As WebControl.WebTextBox
+    Friend WithEvents txt_5261_Qydie As WebControl.WebTextBox
+    Friend WithEvents txt_5263_Rplad As WebControl.WebTextBox
+    Friend WithEvents txt_5265_Rqcnc As WebControl.WebTextBox
+    Friend WithEvents txt_5267_rrkrl As WebControl.WebTextBox
+    Friend WithEvents txt_5270_Rsmga As WebControl.WebTextBox
+    Friend WithEvents chk_5271_Rklbe As WebControl.WebCheckBox
+    Friend WithEvents cmb_5288_Qgysc As WebControl.WebCombo
+    Friend WithEvents rbtn_5159_Nlfnf As WebControl.WebRadioButton
+    Friend WithEvents rbtn_5285_Rsser As WebControl.WebRadioButton
+    Friend WithEvents txt_5297_Rlupy As WebControl.WebTextBox
+    Friend WithEvents cmb_5295_Qnyxx As WebControl.WebCombo
+    Friend WithEvents rbtn_5286_Rsnoa As WebControl.WebRadioButton
+    Friend WithEvents txt_5281_Rmkaq As WebControl.WebTextBox
+    Friend WithEvents txt_5283_Rncke As WebControl.WebTextBox
+    Friend WithEvents txt_5285_Rodxc As WebControl.WebTextBox
+    Friend WithEvents chk_5291_dgybe As WebControl.WebCheckBox
+    Friend WithEvents chk_5279_Rphax As WebControl.WebCheckBox
+    Friend WithEvents chk_5281_Rqtpg As WebControl.WebCheckBox
+    Friend WithEvents rbtn_5287_Rtsia As WebControl.WebRadioButton
+    Friend WithEvents chk_5283_Rrxnb As WebControl.WebCheckBox
+    Friend WithEvents chk_5302_Rjipn As WebControl.WebCheckBox
+    Friend WithEvents chk_5303_Rkjqo As WebControl.WebCheckBox
+    Friend WithEvents chk_5304_Rlkrp As WebControl.WebCheckBox
+    Friend WithEvents txt_5174_Pjmrl As WebControl.WebTextBox
+    Friend WithEvents chk_5305_Rmlsq As WebControl.WebCheckBox
+    Friend WithEvents chk_5306_Rnmtr As WebControl.WebCheckBox
+    Friend WithEvents chk_5307_Ronus As WebControl.WebCheckBox
+    Friend WithEvents txt_5179_pmion As WebControl.WebTextBox
+    Friend WithEvents txt_5184_Ppccn As WebControl.WebTextBox
+    Friend WithEvents chk_5295_Rwdmg As WebControl.WebCheckBox
+    Friend WithEvents txt_5325_Rnemf As WebControl.WebTextBox
+    Friend WithEvents chk_5311_Rodvg As WebControl.WebCheckBox
+    Friend WithEvents chk_5316_Rlixk As WebControl.WebCheckBox
+    Friend WithEvents chk_5317_Rmjyl As WebControl.WebCheckBox
+    Friend WithEvents chk_5318_Rnkzm As WebControl.WebCheckBox
+    Friend WithEvents txt_5330_Rpudy As WebControl.WebTextBox
+    Friend WithEvents txt_5331_Rqvey As WebControl.WebTextBox
+    Friend WithEvents txt_5287_Rpeyg As WebControl.WebTextBox
+    Friend WithEvents txt_5289_Rqfzk As WebControl.WebTextBox
+    Friend WithEvents txt_5291_Rrgal As WebControl.WebTextBox
+    Friend WithEvents txt_5293_Rshbm As WebControl.WebTextBox
+    Friend WithEvents txt_5295_Rstcn As WebControl.WebTextBox
+    Friend WithEvents chk_5320_Rpmcq As WebControl.WebCheckBox
+    Friend WithEvents chk_5321_Rqndr As WebControl.WebCheckBox
+    Friend WithEvents __n9429193a40303966886d9f1d As WebControl.WebTextBox
+    Friend WithEvents __n60f36778672960a29dea1793 As WebControl.WebTextBox
+    Friend WithEvents __n7cb7c4547cf2653590d7a9ac As WebControl.WebTextBox
+    Friend WithEvents __n83891d7fe85c33e52c8b4e58 As WebControl.WebTextBox
+    Friend WithEvents __nbd4fc42a21f1f860a1030e6e As WebControl.WebTextBox
+    Friend WithEvents __n94b6d7efebcc0a9b91c8b7d4 As WebControl.WebTextBox
+    Friend WithEvents __n7eb70257593da06f682a3ddd As WebControl.WebTextBox
+    Friend WithEvents __nb733dd90414d2265835f29ce As WebControl.WebTextBox
+    Friend WithEvents __n70b8a1eedb165e0b9517ce29 As WebControl.WebTextBox
+    Friend WithEvents __nfa3b026410137a2445d8b01e As WebControl.WebTextBox
+    Friend WithEvents __nfd298acc3b6e6831c60e2e0e As WebControl.WebTextBox
+    Friend WithEvents __n167fa3bd837a7c1db48f1fdd As WebControl.WebTextBox
+    Friend WithEvents __nc7b89cfb9abf2c4cb212a484 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __nd94ad3e9fab9eff7b6322694 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __nca6c6588fa01171b20074034 As WebControl.WebTextBox
+    Friend WithEvents __n48986d85f8c0a0601ef7c44a As WebControl.WebTextBox
+    Friend WithEvents __ncde0a477c1bd5d1169068fae As WebControl.WebTextBox
+    Friend WithEvents __n1d862ab0c2c6246bdfa5a7e5 As WebControl.WebTextBox
+    Friend WithEvents __na5d1bfc41f7c667e3904d7c6 As WebControl.WebTextBox
+    Friend WithEvents txt_tottotalins2 As WebControl.WebTextBox
+    Friend WithEvents Programmatic As WebControl.WebTextBox
+    Friend WithEvents cmb_form5 As WebControl.WebCombo
+    Friend WithEvents Radio1 As WebControl.WebRadioButton
+    Friend WithEvents Radio2 As WebControl.WebRadioButton
+    Friend WithEvents Radio3 As WebControl.WebRadioButton
+    Friend WithEvents Radio4 As WebControl.WebRadioButton
+    Friend WithEvents Radio5 As WebControl.WebRadioButton
+    Friend WithEvents dateTimePicker3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dateTimePicker6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Button11 As WebControl.WebTextBox
+    Friend WithEvents dateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents RadioButton6 As WebControl.WebRadioButton
+    Friend WithEvents dateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dateTimePicker7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __na7f9045547466ec8dd4ae6db As WebControl.WebCheckBox
+    Friend WithEvents __n2aebe12132ddb192f4a5160f As WebControl.WebCheckBox
+    Friend WithEvents __n6d2bae4fd9f6892ec95bdbc8 As WebControl.WebCheckBox
+    Friend WithEvents __n05565904fe65aa6c49626e54 As WebControl.WebCheckBox
+    Friend WithEvents __naa885d1d2fc9879a4af1d726 As WebControl.WebCheckBox
+    Friend WithEvents __n34d9ef9208d1b26bc3c7c614 As WebControl.WebTextBox
+    Friend WithEvents cboItem1 As WebControl.WebCombo
+    Friend WithEvents dtpDate6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate9 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate10 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpDate11 As System.Windows.Forms.DateTimePicker
 End Class

@@ -1931,10 +1931,540 @@ Partial Class frm_Form8
         Me.Controls.Add(Me.btn_part8_detail_save)
         Me.btn_part8_company_docs_save = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_part8_company_docs_save)
+        Me.cmb_GroupingCode = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_GroupingCode)
+        Me.TextBox2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox2)
+        Me.block_Des = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.block_Des)
+        Me.Delete_DrpDwn = New System.Windows.Forms.ToolStripMenuItem()
+        Me.optPctNtdRadStandUp = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optPctNtdRadStandUp)
+        Me.txtPctNtdFacWareHouseID = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPctNtdFacWareHouseID)
+        Me.ChkPctNtdFac_Ware_premise_same = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChkPctNtdFac_Ware_premise_same)
+        Me.dcPctNtdWareHouse = New WebControl.WebCombo()
+        Me.Controls.Add(Me.dcPctNtdWareHouse)
+        Me.optPctNtdRadStandDown = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.optPctNtdRadStandDown)
+        Me.PctNtdSummary = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.PctNtdSummary)
+        Me.chkApplicablePctNtd = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkApplicablePctNtd)
+        Me.txtPctNtdDTExciseCellNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPctNtdDTExciseCellNo)
+        Me.ddp_Change_Design = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ddp_Change_Design)
+        Me.txtFixedDuration_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFixedDuration_1)
+        Me.rbEarmarked_1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbEarmarked_1)
+        Me.rbDateStartCurrentFY_1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbDateStartCurrentFY_1)
+        Me.txtAdditionalComments_2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAdditionalComments_2)
+        Me.txtCurrentName_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCurrentName_3)
+        Me.cbNature_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cbNature_3)
+        Me.txtOtherNature_3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOtherNature_3)
+        Me.rbLoanNecessarySecurity_3 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbLoanNecessarySecurity_3)
+        Me.cbAccountCode_1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cbAccountCode_1)
+        Me.tbCtrlCESEC = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tbCtrlCESEC)
+        Me.ChBox_Triqu = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Triqu)
+        Me.ChBox_Autre = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Autre)
+        Me.Txt_OrigineAutre = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_OrigineAutre)
+        Me.Rdb_RoudD = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_RoudD)
+        Me.Rdb_RoudDNon = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_RoudDNon)
+        Me.Rdb_RoudF = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_RoudF)
+        Me.Rdb_RoudFNon = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_RoudFNon)
+        Me.Txt_NbRoulant = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_NbRoulant)
+        Me.cmbxTypeContrat = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbxTypeContrat)
+        Me.TxtCommentContrat = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtCommentContrat)
+        Me.TxtNumeroTVARCS = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNumeroTVARCS)
+        Me.TxtNumeroMSA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNumeroMSA)
+        Me.TxtSiretCinum = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtSiretCinum)
+        Me.Txt_PrevKgTn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.Txt_PrevKgTn)
+        Me.cmbxExerciceDC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbxExerciceDC)
+        Me.cmbxPeriodeDC = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbxPeriodeDC)
+        Me.DtpDateSignature = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateSignature)
+        Me.TxtNomSignataire = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNomSignataire)
+        Me.rdbduplicata = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rdbduplicata)
+        Me.rdbDuplicata0 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbDuplicata0)
+        Me.TxtAdresse = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtAdresse)
+        Me.TxtCodePostal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtCodePostal)
+        Me.TxtVille = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtVille)
+        Me.TxtTelephone = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtTelephone)
+        Me.TxtNomContact = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNomContact)
+        Me.TxtFonctionContact = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtFonctionContact)
+        Me.Rdb_PM = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_PM)
+        Me.Rdb_PP = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_PP)
+        Me.TxtComplRs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtComplRs)
+        Me.Rdb_IdentPmNat = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_IdentPmNat)
+        Me.TxtComplNom = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtComplNom)
+        Me.DtpDateNaissance = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateNaissance)
+        Me.MemComboBxFRNChoisi = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.MemComboBxFRNChoisi)
+        Me.TxtNomExploitation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNomExploitation)
+        Me.cmbxDepartement = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.cmbxDepartement)
+        Me.Rdb_Prod = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_Prod)
+        Me.rdbCodeFideliteProdParReseau = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbCodeFideliteProdParReseau)
+        Me.TxtNomReseau = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNomReseau)
+        Me.Rdb_Assu = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_Assu)
+        Me.DtpDateFinActivite = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateFinActivite)
+        Me.DtpDateDebutActivite = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateDebutActivite)
+        Me.DtpDateAdhesion = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateAdhesion)
+        Me.DtpDateCreation = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DtpDateCreation)
+        Me.TxtCodeFideliteProd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtCodeFideliteProd)
+        Me.TxtSurfaceVerger = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtSurfaceVerger)
+        Me.TxtNbParcelles = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNbParcelles)
+        Me.Rdb_Irrigation = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.Rdb_Irrigation)
+        Me.TxtModeIrrigation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtModeIrrigation)
+        Me.rdbCodeFideliteProdParEnseigne = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbCodeFideliteProdParEnseigne)
+        Me.rdbCodeFideliteProdParAppro = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbCodeFideliteProdParAppro)
+        Me.rdbCodeFideliteProdParNonAppro = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbCodeFideliteProdParNonAppro)
+        Me.TxtNumeroProducteur = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxtNumeroProducteur)
+        Me.ChBox_Gala = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Gala)
+        Me.ChBox_Delic = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Delic)
+        Me.ChBox_Cript = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Cript)
+        Me.ChBox_Golg = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Golg)
+        Me.ChBox_Grann = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Grann)
+        Me.ChBox_Fuji = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Fuji)
+        Me.ChBox_Stark = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Stark)
+        Me.ChBox_Pink = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Pink)
+        Me.ChBox_ChBxRedDel = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_ChBxRedDel)
+        Me.ChBox_Canada = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Canada)
+        Me.ChBox_Reinette = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Reinette)
+        Me.ChBox_Braeburn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Braeburn)
+        Me.ChBox_Jonagold = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Jonagold)
+        Me.ChBox_Elstar = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.ChBox_Elstar)
+        Me.dtp6 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp6)
+        Me.dtp5 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp5)
+        Me.dtp1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp1)
+        Me.dtp2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp2)
+        Me.dtp3 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp3)
+        Me.dtp4 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp4)
+        Me.co_kc_2_2_6_2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_2_6_2)
+        Me.co_kc_2_3_6_1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_3_6_1)
+        Me.co_kc_2_3_6_2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_3_6_2)
+        Me.co_kc_2_4_6_1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_4_6_1)
+        Me.co_kc_2_4_6_2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_4_6_2)
+        Me.co_kc_2_5_6_1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_5_6_1)
+        Me.co_kc_1_2_3_1_3_1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_2_3_1_3_1)
+        Me.co_kc_1_2_3_1_3_2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_2_3_1_3_2)
+        Me.co_kc_2_5_6_3 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_5_6_3)
+        Me.co_kc_3_1_1_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_3_1_1_a1)
+        Me.co_kc_3_1_2_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_3_1_2_a1)
+        Me.co_kc_1_1_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_1_a1)
+        Me.co_kc_1_2_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_2_a1)
+        Me.co_kc_2_1_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_1_a1)
+        Me.co_kc_2_2_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_2_a1)
+        Me.co_kc_2_3_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_3_a1)
+        Me.co_kc_2_4_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_4_a1)
+        Me.co_kc_2_5_a1 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_5_a1)
+        Me.co_kc_3_1_1_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_3_1_1_a2)
+        Me.co_kc_3_1_2_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_3_1_2_a2)
+        Me.co_kc_1_1_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_1_a2)
+        Me.co_kc_1_2_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_1_2_a2)
+        Me.co_kc_2_1_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_1_a2)
+        Me.co_kc_2_2_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_2_a2)
+        Me.co_kc_2_3_a2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.co_kc_2_3_a2)
+        Me.co_kc_2_6_4 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_4)
+        Me.co_kc_2_6_5 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_5)
+        Me.co_kc_2_6_5b = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_5b)
+        Me.co_kc_2_6_6 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_6)
+        Me.co_kc_2_6_7 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_7)
+        Me.co_kc_2_6_7a = New WebControl.WebCombo()
+        Me.Controls.Add(Me.co_kc_2_6_7a)
+        Me.co_kc_1_2_2_1_5_a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_a)
+        Me.co_kc_1_2_2_1_5_b = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_b)
+        Me.co_kc_1_2_2_1_5_c = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_c)
+        Me.co_kc_1_2_2_1_5_d = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_d)
+        Me.co_kc_1_2_2_1_5_e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_e)
+        Me.co_kc_1_2_2_1_5_f = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_f)
+        Me.co_kc_1_2_2_1_5_h = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_h)
+        Me.co_kc_1_2_2_1_5_i = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_i)
+        Me.co_kc_1_2_2_1_5_j = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_j)
+        Me.co_kc_1_2_2_1_5_k = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_k)
+        Me.co_kc_1_2_2_1_5_l = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_l)
+        Me.co_kc_1_2_2_1_5_m = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_m)
+        Me.co_kc_1_2_2_1_5_n = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_n)
+        Me.co_kc_1_2_2_1_5_p = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_p)
+        Me.co_kc_1_2_2_1_5_q = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_q)
+        Me.co_kc_1_2_2_1_5_r = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_r)
+        Me.co_kc_1_2_2_1_5_s = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_s)
+        Me.co_kc_1_2_2_1_5_t = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_t)
+        Me.co_kc_1_2_2_1_5_u1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_u1)
+        Me.co_kc_1_2_2_1_5_u2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_u2)
+        Me.co_kc_1_2_2_1_5_v1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_v1)
+        Me.co_kc_1_2_2_1_5_v2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_v2)
+        Me.co_kc_1_2_2_1_5_w1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_w1)
+        Me.co_kc_1_2_2_1_5_w2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_w2)
+        Me.co_kc_1_2_2_1_5_x1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_x1)
+        Me.co_kc_1_2_2_1_5_x2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_x2)
+        Me.co_kc_1_2_2_1_5_y1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_y1)
+        Me.co_kc_1_2_2_1_5_y2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.co_kc_1_2_2_1_5_y2)
+        Me.dg2 = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dg2)
+        Me.ReadNullValues = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.ReadNullValues)
+        Me.txtNameofChargeholderforADD = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNameofChargeholderforADD)
+        Me.txtAddFormAddLine1Modify = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormAddLine1Modify)
+        Me.txtAddFormAddLine2Modify = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormAddLine2Modify)
+        Me.txtAddFormCITYAdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormCITYAdd)
+        Me.cmbAddFormStatecmbAddFormState = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAddFormStatecmbAddFormState)
+        Me.cmbAddFormCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbAddFormCountry)
+        Me.txtAddFormPincodeAdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormPincodeAdd)
+        Me.txtAddFormEmailIdAdd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormEmailIdAdd)
+        Me.txtOthersTexboxSelchrgholder = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOthersTexboxSelchrgholder)
+        Me.txtAddFormAmtWords = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAddFormAmtWords)
+        Me.txtSerialNumber = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSerialNumber)
+        Me.rbDebenture = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbDebenture)
+        Me.rbDebentureNo = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbDebentureNo)
+        Me.grpOption4 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption4)
+        Me.rbOption5Yes = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbOption5Yes)
+        Me.rbOption5No = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbOption5No)
+        Me.grpOption5 = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOption5)
+        Me.txtCmpltendate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCmpltendate)
+        Me.dtpComp_Date = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpComp_Date)
+        Me.txtChrgeVolume = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtChrgeVolume)
+        Me.txtAnyOtherTerms = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAnyOtherTerms)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents optPctNtdStateYes As WebControl.WebRadioButton
     Friend WithEvents optPctNtdStateNo As WebControl.WebRadioButton
     Friend WithEvents optPctNtdDistrictYes As WebControl.WebRadioButton
     Friend WithEvents optPctNtdDistrictNo As WebControl.WebRadioButton
+    Friend WithEvents cmb_GroupingCode As WebControl.WebCombo
+    Friend WithEvents TextBox2 As WebControl.WebTextBox
+    Friend WithEvents block_Des As WebControl.WebTextBox
+    Friend WithEvents Delete_DrpDwn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optPctNtdRadStandUp As WebControl.WebRadioButton
+    Friend WithEvents txtPctNtdFacWareHouseID As WebControl.WebTextBox
+    Friend WithEvents ChkPctNtdFac_Ware_premise_same As WebControl.WebCheckBox
+    Friend WithEvents dcPctNtdWareHouse As WebControl.WebCombo
+    Friend WithEvents optPctNtdRadStandDown As WebControl.WebRadioButton
+    Friend WithEvents PctNtdSummary As System.Windows.Forms.TabControl
+    Friend WithEvents chkApplicablePctNtd As WebControl.WebCheckBox
+    Friend WithEvents txtPctNtdDTExciseCellNo As WebControl.WebTextBox
+    Friend WithEvents ddp_Change_Design As WebControl.WebCombo
+    Friend WithEvents txtFixedDuration_1 As WebControl.WebTextBox
+    Friend WithEvents rbEarmarked_1 As WebControl.WebRadioButton
+    Friend WithEvents rbDateStartCurrentFY_1 As WebControl.WebRadioButton
+    Friend WithEvents txtAdditionalComments_2 As WebControl.WebTextBox
+    Friend WithEvents txtCurrentName_3 As WebControl.WebTextBox
+    Friend WithEvents cbNature_3 As WebControl.WebTextBox
+    Friend WithEvents txtOtherNature_3 As WebControl.WebTextBox
+    Friend WithEvents rbLoanNecessarySecurity_3 As WebControl.WebRadioButton
+    Friend WithEvents cbAccountCode_1 As WebControl.WebCombo
+    Friend WithEvents tbCtrlCESEC As System.Windows.Forms.TabControl
+    Friend WithEvents ChBox_Triqu As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Autre As WebControl.WebCheckBox
+    Friend WithEvents Txt_OrigineAutre As WebControl.WebTextBox
+    Friend WithEvents Rdb_RoudD As WebControl.WebRadioButton
+    Friend WithEvents Rdb_RoudDNon As WebControl.WebRadioButton
+    Friend WithEvents Rdb_RoudF As WebControl.WebRadioButton
+    Friend WithEvents Rdb_RoudFNon As WebControl.WebRadioButton
+    Friend WithEvents Txt_NbRoulant As WebControl.WebTextBox
+    Friend WithEvents cmbxTypeContrat As WebControl.WebTextBox
+    Friend WithEvents TxtCommentContrat As WebControl.WebTextBox
+    Friend WithEvents TxtNumeroTVARCS As WebControl.WebTextBox
+    Friend WithEvents TxtNumeroMSA As WebControl.WebTextBox
+    Friend WithEvents TxtSiretCinum As WebControl.WebTextBox
+    Friend WithEvents Txt_PrevKgTn As WebControl.WebTextBox
+    Friend WithEvents cmbxExerciceDC As WebControl.WebTextBox
+    Friend WithEvents cmbxPeriodeDC As WebControl.WebTextBox
+    Friend WithEvents DtpDateSignature As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxtNomSignataire As WebControl.WebTextBox
+    Friend WithEvents rdbduplicata As WebControl.WebCheckBox
+    Friend WithEvents rdbDuplicata0 As WebControl.WebRadioButton
+    Friend WithEvents TxtAdresse As WebControl.WebTextBox
+    Friend WithEvents TxtCodePostal As WebControl.WebTextBox
+    Friend WithEvents TxtVille As WebControl.WebTextBox
+    Friend WithEvents TxtTelephone As WebControl.WebTextBox
+    Friend WithEvents TxtNomContact As WebControl.WebTextBox
+    Friend WithEvents TxtFonctionContact As WebControl.WebTextBox
+    Friend WithEvents Rdb_PM As WebControl.WebRadioButton
+    Friend WithEvents Rdb_PP As WebControl.WebRadioButton
+    Friend WithEvents TxtComplRs As WebControl.WebTextBox
+    Friend WithEvents Rdb_IdentPmNat As WebControl.WebRadioButton
+    Friend WithEvents TxtComplNom As WebControl.WebTextBox
+    Friend WithEvents DtpDateNaissance As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MemComboBxFRNChoisi As WebControl.WebTextBox
+    Friend WithEvents TxtNomExploitation As WebControl.WebTextBox
+    Friend WithEvents cmbxDepartement As WebControl.WebTextBox
+    Friend WithEvents Rdb_Prod As WebControl.WebRadioButton
+    Friend WithEvents rdbCodeFideliteProdParReseau As WebControl.WebRadioButton
+    Friend WithEvents TxtNomReseau As WebControl.WebTextBox
+    Friend WithEvents Rdb_Assu As WebControl.WebRadioButton
+    Friend WithEvents DtpDateFinActivite As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpDateDebutActivite As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpDateAdhesion As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpDateCreation As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxtCodeFideliteProd As WebControl.WebTextBox
+    Friend WithEvents TxtSurfaceVerger As WebControl.WebTextBox
+    Friend WithEvents TxtNbParcelles As WebControl.WebTextBox
+    Friend WithEvents Rdb_Irrigation As WebControl.WebRadioButton
+    Friend WithEvents TxtModeIrrigation As WebControl.WebTextBox
+    Friend WithEvents rdbCodeFideliteProdParEnseigne As WebControl.WebRadioButton
+    Friend WithEvents rdbCodeFideliteProdParAppro As WebControl.WebRadioButton
+    Friend WithEvents rdbCodeFideliteProdParNonAppro As WebControl.WebRadioButton
+    Friend WithEvents TxtNumeroProducteur As WebControl.WebTextBox
+    Friend WithEvents ChBox_Gala As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Delic As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Cript As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Golg As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Grann As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Fuji As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Stark As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Pink As WebControl.WebCheckBox
+    Friend WithEvents ChBox_ChBxRedDel As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Canada As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Reinette As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Braeburn As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Jonagold As WebControl.WebCheckBox
+    Friend WithEvents ChBox_Elstar As WebControl.WebCheckBox
+    Friend WithEvents dtp6 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents co_kc_2_2_6_2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_3_6_1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_3_6_2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_4_6_1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_4_6_2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_5_6_1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_2_3_1_3_1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_2_3_1_3_2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_5_6_3 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_3_1_1_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_3_1_2_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_1_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_2_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_1_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_2_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_3_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_4_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_5_a1 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_3_1_1_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_3_1_2_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_1_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_1_2_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_1_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_2_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_3_a2 As WebControl.WebCheckBox
+    Friend WithEvents co_kc_2_6_4 As WebControl.WebCombo
+    Friend WithEvents co_kc_2_6_5 As WebControl.WebCombo
+    Friend WithEvents co_kc_2_6_5b As WebControl.WebCombo
+    Friend WithEvents co_kc_2_6_6 As WebControl.WebCombo
+    Friend WithEvents co_kc_2_6_7 As WebControl.WebCombo
+    Friend WithEvents co_kc_2_6_7a As WebControl.WebCombo
+    Friend WithEvents co_kc_1_2_2_1_5_a As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_b As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_c As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_d As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_e As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_f As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_h As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_i As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_j As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_k As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_l As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_m As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_n As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_p As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_q As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_r As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_s As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_t As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_u1 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_u2 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_v1 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_v2 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_w1 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_w2 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_x1 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_x2 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_y1 As WebControl.WebTextBox
+    Friend WithEvents co_kc_1_2_2_1_5_y2 As WebControl.WebTextBox
+    Friend WithEvents dg2 As System.Windows.Forms.DataGridView
+    Friend WithEvents ReadNullValues As WebControl.WebTextBox
+    Friend WithEvents txtNameofChargeholderforADD As WebControl.WebTextBox
+    Friend WithEvents txtAddFormAddLine1Modify As WebControl.WebTextBox
+    Friend WithEvents txtAddFormAddLine2Modify As WebControl.WebTextBox
+    Friend WithEvents txtAddFormCITYAdd As WebControl.WebTextBox
+    Friend WithEvents cmbAddFormStatecmbAddFormState As WebControl.WebCombo
+    Friend WithEvents cmbAddFormCountry As WebControl.WebCombo
+    Friend WithEvents txtAddFormPincodeAdd As WebControl.WebTextBox
+    Friend WithEvents txtAddFormEmailIdAdd As WebControl.WebTextBox
+    Friend WithEvents txtOthersTexboxSelchrgholder As WebControl.WebTextBox
+    Friend WithEvents txtAddFormAmtWords As WebControl.WebTextBox
+    Friend WithEvents txtSerialNumber As WebControl.WebTextBox
+    Friend WithEvents rbDebenture As WebControl.WebRadioButton
+    Friend WithEvents rbDebentureNo As WebControl.WebRadioButton
+    Friend WithEvents grpOption4 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbOption5Yes As WebControl.WebRadioButton
+    Friend WithEvents rbOption5No As WebControl.WebRadioButton
+    Friend WithEvents grpOption5 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCmpltendate As WebControl.WebTextBox
+    Friend WithEvents dtpComp_Date As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtChrgeVolume As WebControl.WebTextBox
+    Friend WithEvents txtAnyOtherTerms As WebControl.WebTextBox
 End Class

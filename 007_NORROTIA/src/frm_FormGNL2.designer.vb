@@ -1753,6 +1753,124 @@ Partial Class frm_FormGNL2
         Me.Controls.Add(Me.cbxStatoRap)
         Me.dtpDataFirma = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtpDataFirma)
+        Me.txt_trip_number = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_trip_number)
+        Me.txt_entry_duration = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_entry_duration)
+        Me.frmdate1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.frmdate1)
+        Me.todate1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.todate1)
+        Me.hireDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.hireDate)
+        Me.cmb_NameAll = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_NameAll)
+        Me.cmb_NameThai = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_NameThai)
+        Me.dtp_AdtYrEndDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_AdtYrEndDate)
+        Me.lbl_AdtYrEndDate = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lbl_AdtYrEndDate)
+        Me.rdbP6Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP6Grp2)
+        Me.rdbP1Grp1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP1Grp1)
+        Me.rdbB1cprGrp1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbB1cprGrp1)
+        Me.rdbP8Grp1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP8Grp1)
+        Me.rdbP1Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP1Grp2)
+        Me.rdbP6Grp1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP6Grp1)
+        Me.rdbP16Grp1 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP16Grp1)
+        Me.rdbP13Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP13Grp2)
+        Me.rdbP2Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP2Grp2)
+        Me.rdbP3Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP3Grp2)
+        Me.rdbP5Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP5Grp2)
+        Me.rdbP7Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP7Grp2)
+        Me.rdbP4Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP4Grp2)
+        Me.rdbP11Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP11Grp2)
+        Me.rdbP8Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP8Grp2)
+        Me.rdbP9Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP9Grp2)
+        Me.rdbP10Grp2 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbP10Grp2)
+        Me.DateTimePicker7 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker7)
+        Me.TextBox15 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox15)
+        Me.TextBox16 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox16)
+        Me.DateTimePicker8 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker8)
+        Me.ComboBox4 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox4)
+        Me.RadioButton2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.RadioButton2)
+        Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker1)
+        Me.ComboBox9 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox9)
+        Me.DateTimePicker29 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker29)
+        Me.TextBox1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox1)
+        Me.DateTimePicker31 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker31)
+        Me.TextBox4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox4)
+        Me.RadioButton4 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.RadioButton4)
+        Me.ComboBox7 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.ComboBox7)
+        Me.TextBox13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TextBox13)
+        Me.DateTimePicker5 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DateTimePicker5)
+        Me.rd6 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd6)
+        Me.rd7 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd7)
+        Me.rd8 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd8)
+        Me.rd9 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd9)
+        Me.rd10 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd10)
+        Me.rd11 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd11)
+        Me.rd12 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd12)
+        Me.rd13 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd13)
+        Me.rd14 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd14)
+        Me.rd15 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd15)
+        Me.rd16 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd16)
+        Me.rd17 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd17)
+        Me.rd18 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd18)
+        Me.rd19 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd19)
+        Me.rd20 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd20)
+        Me.rd21 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd21)
+        Me.rd22 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.rd22)
 
     End Sub
 
@@ -1893,4 +2011,63 @@ Partial Class frm_FormGNL2
     Friend WithEvents dtpDataDeposito As System.Windows.Forms.DateTimePicker
     Friend WithEvents cbxStatoRap As WebControl.WebTextBox
     Friend WithEvents dtpDataFirma As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_trip_number As WebControl.WebTextBox
+    Friend WithEvents txt_entry_duration As WebControl.WebTextBox
+    Friend WithEvents frmdate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents todate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents hireDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmb_NameAll As WebControl.WebCombo
+    Friend WithEvents cmb_NameThai As WebControl.WebCombo
+    Friend WithEvents dtp_AdtYrEndDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lbl_AdtYrEndDate As System.Windows.Forms.Label
+    Friend WithEvents rdbP6Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP1Grp1 As WebControl.WebRadioButton
+    Friend WithEvents rdbB1cprGrp1 As WebControl.WebRadioButton
+    Friend WithEvents rdbP8Grp1 As WebControl.WebRadioButton
+    Friend WithEvents rdbP1Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP6Grp1 As WebControl.WebRadioButton
+    Friend WithEvents rdbP16Grp1 As WebControl.WebRadioButton
+    Friend WithEvents rdbP13Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP2Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP3Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP5Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP7Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP4Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP11Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP8Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP9Grp2 As WebControl.WebRadioButton
+    Friend WithEvents rdbP10Grp2 As WebControl.WebRadioButton
+    Friend WithEvents DateTimePicker7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox15 As WebControl.WebTextBox
+    Friend WithEvents TextBox16 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ComboBox4 As WebControl.WebCombo
+    Friend WithEvents RadioButton2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ComboBox9 As WebControl.WebCombo
+    Friend WithEvents DateTimePicker29 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox1 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker31 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox4 As WebControl.WebTextBox
+    Friend WithEvents RadioButton4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ComboBox7 As WebControl.WebCombo
+    Friend WithEvents TextBox13 As WebControl.WebTextBox
+    Friend WithEvents DateTimePicker5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rd6 As WebControl.WebCheckBox
+    Friend WithEvents rd7 As WebControl.WebCheckBox
+    Friend WithEvents rd8 As WebControl.WebCheckBox
+    Friend WithEvents rd9 As WebControl.WebCheckBox
+    Friend WithEvents rd10 As WebControl.WebCheckBox
+    Friend WithEvents rd11 As WebControl.WebCheckBox
+    Friend WithEvents rd12 As WebControl.WebCheckBox
+    Friend WithEvents rd13 As WebControl.WebCheckBox
+    Friend WithEvents rd14 As WebControl.WebCheckBox
+    Friend WithEvents rd15 As WebControl.WebCheckBox
+    Friend WithEvents rd16 As WebControl.WebCheckBox
+    Friend WithEvents rd17 As WebControl.WebCheckBox
+    Friend WithEvents rd18 As WebControl.WebCheckBox
+    Friend WithEvents rd19 As WebControl.WebCheckBox
+    Friend WithEvents rd20 As WebControl.WebCheckBox
+    Friend WithEvents rd21 As WebControl.WebCheckBox
+    Friend WithEvents rd22 As WebControl.WebCheckBox
 End Class

@@ -819,9 +819,198 @@ Partial Class frm_GenerateXml
         Me.Controls.Add(Me.M3T_Address)
         Me.cmbfiscalendmonth = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbfiscalendmonth)
+        Me.cmb_Question = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Question)
+        Me.txt_OppositionMember = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_OppositionMember)
+        Me.txt_Chairman = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Chairman)
+        Me.btnNext = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnNext)
+        Me.txt_SigneeName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_SigneeName)
+        Me.txt_VinNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_VinNo)
+        Me.cmb_SigneeDesignation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_SigneeDesignation)
+        Me.rdoYes = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoYes)
+        Me.CredentialText = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CredentialText)
+        Me.chkBoardOfDirectors = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkBoardOfDirectors)
+        Me.chkAuditCommitee = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkAuditCommitee)
+        Me.tbGenerateXBRL = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.tbGenerateXBRL)
+        Me.chkListingDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkListingDate)
+        Me.chkToDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkToDate)
+        Me.DGFloat = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGFloat)
+        Me.chkStandalone = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkStandalone)
+        Me.chkFromDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkFromDate)
+        Me.DGCGPrin = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGCGPrin)
+        Me.chkCGReportDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkCGReportDate)
+        Me.chkCGMeetingHeld = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCGMeetingHeld)
+        Me.chkCGMeetingDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkCGMeetingDate)
+        Me.chkCGMeetingToDate = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCGMeetingToDate)
+        Me.chkCGAuditHeld = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkCGAuditHeld)
+        Me.chkCGAuditDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkCGAuditDate)
+        Me.chkCGAuditFromDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.chkCGAuditFromDate)
+        Me.txtCGCertificateNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCGCertificateNo)
+        Me.txtStandaloneNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtStandaloneNo)
+        Me.DGStandaloneCG = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DGStandaloneCG)
+        Me.chkStandaloneAuditor = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkStandaloneAuditor)
+        Me.txtAuditorName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAuditorName)
+        Me.txtAuditorFirmRegNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAuditorFirmRegNo)
+        Me.chkSignatory = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkSignatory)
+        Me.txtSignatoryName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSignatoryName)
+        Me.txtPlace = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPlace)
+        Me.chkSignDate = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkSignDate)
+        Me.cmbDesignation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbDesignation)
+        Me.cmbSignatory = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbSignatory)
+        Me.chkGrp2 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkGrp2)
+        Me.dtp_PeriodCoveredFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_PeriodCoveredFrom)
+        Me.dtpdate_egmDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpdate_egmDate)
+        Me.dtpMeetingDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpMeetingDate)
+        Me.dtp_PeriodCoveredTo = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_PeriodCoveredTo)
+        Me.dtp_LastFinancialYearEnding = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_LastFinancialYearEnding)
+        Me.dtp_previousfinancialyear = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_previousfinancialyear)
+        Me.txtCompanyName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanyName)
+        Me.txtCin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCin)
+        Me.txtPanNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPanNo)
+        Me.txtWebsiteURL = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtWebsiteURL)
+        Me.cmb_csName = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_csName)
+        Me.txtsrn = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtsrn)
+        Me.txtCompanyWebsite = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanyWebsite)
+        Me.dtp_previousparentyear = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_previousparentyear)
+        Me.Grd_DirDate = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.Grd_DirDate)
+        Me.grd_Auditor = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.grd_Auditor)
+        Me.Grd_InstSRN = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.Grd_InstSRN)
+        Me.dtptermination_date = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.dtptermination_date)
+        Me.txtAudRNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAudRNo)
+        Me.txt_Unquotes = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.txt_Unquotes)
+        Me.DTP_Document_Voucher = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTP_Document_Voucher)
+        Me.dtp_Constitutioncer = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Constitutioncer)
+        Me.dtp_cma_prev = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_cma_prev)
+        Me.cmb_currentmonth = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.cmb_currentmonth)
+        Me.dtp_annualreturn_prev = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_annualreturn_prev)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents M3D_Signing As WebControl.WebTextBox
     Friend WithEvents M3T_Address As WebControl.WebTextBox
     Friend WithEvents cmbfiscalendmonth As WebControl.WebCombo
+    Friend WithEvents cmb_Question As WebControl.WebCombo
+    Friend WithEvents txt_OppositionMember As WebControl.WebTextBox
+    Friend WithEvents txt_Chairman As WebControl.WebTextBox
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents txt_SigneeName As WebControl.WebTextBox
+    Friend WithEvents txt_VinNo As WebControl.WebTextBox
+    Friend WithEvents cmb_SigneeDesignation As WebControl.WebCombo
+    Friend WithEvents rdoYes As System.Windows.Forms.RadioButton
+    Friend WithEvents CredentialText As WebControl.WebTextBox
+    Friend WithEvents chkBoardOfDirectors As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkAuditCommitee As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tbGenerateXBRL As System.Windows.Forms.TabControl
+    Friend WithEvents chkListingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DGFloat As GenericDataGridView.GenericDataGridView
+    Friend WithEvents chkStandalone As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkFromDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DGCGPrin As GenericDataGridView.GenericDataGridView
+    Friend WithEvents chkCGReportDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkCGMeetingHeld As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCGMeetingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkCGMeetingToDate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCGAuditHeld As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCGAuditDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkCGAuditFromDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtCGCertificateNo As WebControl.WebTextBox
+    Friend WithEvents txtStandaloneNo As WebControl.WebTextBox
+    Friend WithEvents DGStandaloneCG As GenericDataGridView.GenericDataGridView
+    Friend WithEvents chkStandaloneAuditor As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAuditorName As WebControl.WebTextBox
+    Friend WithEvents txtAuditorFirmRegNo As WebControl.WebTextBox
+    Friend WithEvents chkSignatory As System.Windows.Forms.CheckBox
+    Friend WithEvents txtSignatoryName As WebControl.WebTextBox
+    Friend WithEvents txtPlace As WebControl.WebTextBox
+    Friend WithEvents chkSignDate As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbDesignation As WebControl.WebCombo
+    Friend WithEvents cmbSignatory As WebControl.WebCombo
+    Friend WithEvents chkGrp2 As System.Windows.Forms.CheckBox
+    Friend WithEvents dtp_PeriodCoveredFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpdate_egmDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpMeetingDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_PeriodCoveredTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_LastFinancialYearEnding As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_previousfinancialyear As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtCompanyName As WebControl.WebTextBox
+    Friend WithEvents txtCin As WebControl.WebTextBox
+    Friend WithEvents txtPanNo As WebControl.WebTextBox
+    Friend WithEvents txtWebsiteURL As WebControl.WebTextBox
+    Friend WithEvents cmb_csName As WebControl.WebCombo
+    Friend WithEvents txtsrn As WebControl.WebTextBox
+    Friend WithEvents txtCompanyWebsite As WebControl.WebTextBox
+    Friend WithEvents dtp_previousparentyear As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Grd_DirDate As System.Windows.Forms.DataGridView
+    Friend WithEvents grd_Auditor As System.Windows.Forms.DataGridView
+    Friend WithEvents Grd_InstSRN As System.Windows.Forms.DataGridView
+    Friend WithEvents dtptermination_date As WebControl.WebCheckBox
+    Friend WithEvents txtAudRNo As WebControl.WebTextBox
+    Friend WithEvents txt_Unquotes As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DTP_Document_Voucher As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_Constitutioncer As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_cma_prev As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmb_currentmonth As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_annualreturn_prev As System.Windows.Forms.DateTimePicker
 End Class

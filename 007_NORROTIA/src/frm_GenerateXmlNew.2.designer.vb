@@ -1118,6 +1118,216 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.combo_datedirectors)
         Me.DatePick_dateremun = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.DatePick_dateremun)
+        Me.txtauditname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtauditname)
+        Me.txtauditornadd = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtauditornadd)
+        Me.txtDetailsOfApplicable = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDetailsOfApplicable)
+        Me.chk_RecodRemoval = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_RecodRemoval)
+        Me.chk_Detail1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Detail1)
+        Me.chk_Detail2 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Detail2)
+        Me.chk_Detail3 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Detail3)
+        Me.grp_Details = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_Details)
+        Me.grp_Pan = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_Pan)
+        Me.grp_Partner = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_Partner)
+        Me.chk_Declaration = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Declaration)
+        Me.rd_print_word = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rd_print_word)
+        Me.chk_signrequired = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_signrequired)
+        Me.mnu_Amendmenthistory = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mnu_Amendmenthistory)
+        Me.chk_Reference = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Reference)
+        Me.chk_Option = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_Option)
+        Me.txt_Value1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Value1)
+        Me.txt_Value2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Value2)
+        Me.txt_Detail1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail1)
+        Me.txt_Detail2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail2)
+        Me.txt_Detail3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail3)
+        Me.txt_Detail4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail4)
+        Me.cmb_Detail1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Detail1)
+        Me.cmb_Detail2 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Detail2)
+        Me.txt_Detail5 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail5)
+        Me.txt_Detail6 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Detail6)
+        Me.grpConsolidated = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpConsolidated)
+        Me.cmbStateId = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbStateId)
+        Me.cmbSecPAN = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbSecPAN)
+        Me.GridBalsheet = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.GridBalsheet)
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.RadioButton4)
+        Me.cmbSignBy = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbSignBy)
+        Me.cmbPosition = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbPosition)
+        Me.lblInfo39 = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblInfo39)
+        Me.rdoInfo39b = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoInfo39b)
+        Me.rdoInfo39c = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoInfo39c)
+        Me.rdoInfo45 = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rdoInfo45)
+        Me.txtCompany01 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompany01)
+        Me.txtCompany02 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompany02)
+        Me.txtCompany03 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompany03)
+        Me.txtCompany04 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompany04)
+        Me.cboCountry = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboCountry)
+        Me.cboProvince = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboProvince)
+        Me.cboCompany09 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboCompany09)
+        Me.grpOptionalInfo = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpOptionalInfo)
+        Me.reportdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.reportdate)
+        Me.todate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.todate)
+        Me.todate_acsh = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.todate_acsh)
+        Me.todate_rq = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.todate_rq)
+        Me.rdb_Auditor = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Auditor)
+        Me.rdb_Individual = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Individual)
+        Me.rdb_Appoint = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_Appoint)
+        Me.txtCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCapital)
+        Me.rd_Capital = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rd_Capital)
+        Me.rdb_adhoc = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdb_adhoc)
+        Me.dtp_adhocDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_adhocDate)
+        Me.dtp_adhocFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_adhocFrom)
+        Me.rdbInvestor = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbInvestor)
+        Me.dtpEstablish = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpEstablish)
+        Me.fromdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.fromdate)
+        Me.txtRegNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtRegNo)
+        Me.cmpy3 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.cmpy3)
+        Me.txtCmpyName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCmpyName)
+        Me.txtvat = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtvat)
+        Me.chkpay = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.chkpay)
+        Me.txtPayDetails = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPayDetails)
+        Me.chkOther = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkOther)
+        Me.txtOther = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOther)
+        Me.txtSignatoryName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSignatoryName)
+        Me.dtpSignDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpSignDate)
+        Me.cboDesignation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboDesignation)
+        Me.rdbOption1A = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbOption1A)
+        Me.rdbOption1B = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbOption1B)
+        Me.rdbOption2A = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbOption2A)
+        Me.rdbOption2B = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rdbOption2B)
+        Me.chkDIN = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkDIN)
+        Me.txtDIN = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtDIN)
+        Me.chk_PostedVouchers = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chk_PostedVouchers)
+        Me.fromPost = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.fromPost)
+        Me.toPost = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.toPost)
+        Me.__n83891d7fe85c33e52c8b4e58 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n83891d7fe85c33e52c8b4e58)
+        Me.__nd4ea3fc5537ce615543ea44f = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nd4ea3fc5537ce615543ea44f)
+        Me.__n50cff72c8e550546d661ec23 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n50cff72c8e550546d661ec23)
+        Me.__nc3cc23dd4a7202e19f344b6a = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nc3cc23dd4a7202e19f344b6a)
+        Me.__n330f727f4b59150983aa6292 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__n330f727f4b59150983aa6292)
+        Me.dtp_direcmast3_DateAppointmentBackTo = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast3_DateAppointmentBackTo)
+        Me.dtp_direcmast2_DateAppointmentToDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast2_DateAppointmentToDate)
+        Me.dtp_direcmast3_DateAppointmentToDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast3_DateAppointmentToDate)
+        Me.dtp_direcmast1_DateAppointmentBackTo = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast1_DateAppointmentBackTo)
+        Me.dtp_direcmast1_DateAppointmentToDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast1_DateAppointmentToDate)
+        Me.txt_direcmast3TelNumber = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3TelNumber)
+        Me.txt_direcmast3Fax = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3Fax)
+        Me.txt_direcmast3Email = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3Email)
+        Me.txt_direcmast3MobiPhone = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3MobiPhone)
+        Me.cmb_direcmast3Gender = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_direcmast3Gender)
+        Me.txt_direcmast3Birthday = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3Birthday)
+        Me.txt_direcmast3Nationality = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_direcmast3Nationality)
+        Me.dtp_direcmast3TotiMaxValue = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_direcmast3TotiMaxValue)
+        Me.dgr_director_based_share1 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.dgr_director_based_share1)
+        Me.rad_unaltered_set = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_unaltered_set)
+        Me.rad_unaltered_note = New System.Windows.Forms.RadioButton()
+        Me.Controls.Add(Me.rad_unaltered_note)
+        Me.mtbx_auditorname = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mtbx_auditorname)
+        Me.mtbx_auditorname_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mtbx_auditorname_1)
+        Me.mtbx_countryincorp = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.mtbx_countryincorp)
+        Me.combo_natureduns_name = New WebControl.WebCombo()
+        Me.Controls.Add(Me.combo_natureduns_name)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents ColReportTag As WebControl.WebTextBox
@@ -1152,4 +1362,109 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents checkdate_directors As System.Windows.Forms.DateTimePicker
     Friend WithEvents combo_datedirectors As System.Windows.Forms.DateTimePicker
     Friend WithEvents DatePick_dateremun As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtauditname As WebControl.WebTextBox
+    Friend WithEvents txtauditornadd As WebControl.WebTextBox
+    Friend WithEvents txtDetailsOfApplicable As WebControl.WebTextBox
+    Friend WithEvents chk_RecodRemoval As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Detail1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Detail2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Detail3 As System.Windows.Forms.CheckBox
+    Friend WithEvents grp_Details As System.Windows.Forms.GroupBox
+    Friend WithEvents grp_Pan As System.Windows.Forms.GroupBox
+    Friend WithEvents grp_Partner As System.Windows.Forms.GroupBox
+    Friend WithEvents chk_Declaration As System.Windows.Forms.CheckBox
+    Friend WithEvents rd_print_word As System.Windows.Forms.RadioButton
+    Friend WithEvents chk_signrequired As System.Windows.Forms.CheckBox
+    Friend WithEvents mnu_Amendmenthistory As WebControl.WebTextBox
+    Friend WithEvents chk_Reference As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Option As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_Value1 As WebControl.WebTextBox
+    Friend WithEvents txt_Value2 As WebControl.WebTextBox
+    Friend WithEvents txt_Detail1 As WebControl.WebTextBox
+    Friend WithEvents txt_Detail2 As WebControl.WebTextBox
+    Friend WithEvents txt_Detail3 As WebControl.WebTextBox
+    Friend WithEvents txt_Detail4 As WebControl.WebTextBox
+    Friend WithEvents cmb_Detail1 As WebControl.WebCombo
+    Friend WithEvents cmb_Detail2 As WebControl.WebCombo
+    Friend WithEvents txt_Detail5 As WebControl.WebTextBox
+    Friend WithEvents txt_Detail6 As WebControl.WebTextBox
+    Friend WithEvents grpConsolidated As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbStateId As WebControl.WebCombo
+    Friend WithEvents cmbSecPAN As WebControl.WebCombo
+    Friend WithEvents GridBalsheet As System.Windows.Forms.DataGridView
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents cmbSignBy As WebControl.WebCombo
+    Friend WithEvents cmbPosition As WebControl.WebCombo
+    Friend WithEvents lblInfo39 As System.Windows.Forms.Label
+    Friend WithEvents rdoInfo39b As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoInfo39c As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoInfo45 As System.Windows.Forms.RadioButton
+    Friend WithEvents txtCompany01 As WebControl.WebTextBox
+    Friend WithEvents txtCompany02 As WebControl.WebTextBox
+    Friend WithEvents txtCompany03 As WebControl.WebTextBox
+    Friend WithEvents txtCompany04 As WebControl.WebTextBox
+    Friend WithEvents cboCountry As WebControl.WebCombo
+    Friend WithEvents cboProvince As WebControl.WebCombo
+    Friend WithEvents cboCompany09 As WebControl.WebCombo
+    Friend WithEvents grpOptionalInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents reportdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents todate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents todate_acsh As System.Windows.Forms.DateTimePicker
+    Friend WithEvents todate_rq As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdb_Auditor As WebControl.WebRadioButton
+    Friend WithEvents rdb_Individual As WebControl.WebRadioButton
+    Friend WithEvents rdb_Appoint As WebControl.WebRadioButton
+    Friend WithEvents txtCapital As WebControl.WebTextBox
+    Friend WithEvents rd_Capital As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_adhoc As WebControl.WebRadioButton
+    Friend WithEvents dtp_adhocDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_adhocFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rdbInvestor As WebControl.WebRadioButton
+    Friend WithEvents dtpEstablish As System.Windows.Forms.DateTimePicker
+    Friend WithEvents fromdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtRegNo As WebControl.WebTextBox
+    Friend WithEvents cmpy3 As WebControl.WebCheckBox
+    Friend WithEvents txtCmpyName As WebControl.WebTextBox
+    Friend WithEvents txtvat As WebControl.WebTextBox
+    Friend WithEvents chkpay As WebControl.WebCheckBox
+    Friend WithEvents txtPayDetails As WebControl.WebTextBox
+    Friend WithEvents chkOther As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOther As WebControl.WebTextBox
+    Friend WithEvents txtSignatoryName As WebControl.WebTextBox
+    Friend WithEvents dtpSignDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cboDesignation As WebControl.WebCombo
+    Friend WithEvents rdbOption1A As WebControl.WebRadioButton
+    Friend WithEvents rdbOption1B As WebControl.WebRadioButton
+    Friend WithEvents rdbOption2A As WebControl.WebRadioButton
+    Friend WithEvents rdbOption2B As WebControl.WebRadioButton
+    Friend WithEvents chkDIN As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDIN As WebControl.WebTextBox
+    Friend WithEvents chk_PostedVouchers As System.Windows.Forms.CheckBox
+    Friend WithEvents fromPost As System.Windows.Forms.DateTimePicker
+    Friend WithEvents toPost As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __n83891d7fe85c33e52c8b4e58 As WebControl.WebCheckBox
+    Friend WithEvents __nd4ea3fc5537ce615543ea44f As WebControl.WebCheckBox
+    Friend WithEvents __n50cff72c8e550546d661ec23 As WebControl.WebCheckBox
+    Friend WithEvents __nc3cc23dd4a7202e19f344b6a As WebControl.WebCheckBox
+    Friend WithEvents __n330f727f4b59150983aa6292 As WebControl.WebCheckBox
+    Friend WithEvents dtp_direcmast3_DateAppointmentBackTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_direcmast2_DateAppointmentToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_direcmast3_DateAppointmentToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_direcmast1_DateAppointmentBackTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_direcmast1_DateAppointmentToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_direcmast3TelNumber As WebControl.WebTextBox
+    Friend WithEvents txt_direcmast3Fax As WebControl.WebTextBox
+    Friend WithEvents txt_direcmast3Email As WebControl.WebTextBox
+    Friend WithEvents txt_direcmast3MobiPhone As WebControl.WebTextBox
+    Friend WithEvents cmb_direcmast3Gender As WebControl.WebCombo
+    Friend WithEvents txt_direcmast3Birthday As WebControl.WebTextBox
+    Friend WithEvents txt_direcmast3Nationality As WebControl.WebTextBox
+    Friend WithEvents dtp_direcmast3TotiMaxValue As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dgr_director_based_share1 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents rad_unaltered_set As System.Windows.Forms.RadioButton
+    Friend WithEvents rad_unaltered_note As System.Windows.Forms.RadioButton
+    Friend WithEvents mtbx_auditorname As WebControl.WebTextBox
+    Friend WithEvents mtbx_auditorname_1 As WebControl.WebTextBox
+    Friend WithEvents mtbx_countryincorp As WebControl.WebTextBox
+    Friend WithEvents combo_natureduns_name As WebControl.WebCombo
 End Class

@@ -31,7 +31,7 @@ Public Class frm_GetUNamePW
         cmb_Comany.ItemData.Clear()
         cmb_Comany.ItemData1.Clear()
         cmb_Comany.Items.Clear()
-        CompanyMasterBll = New CompanyMaster
+        CompanyMasterBll = New W23ACBLL.CompanyMaster
         DataCompLoginDS = CompanyMasterBll.GetDataCompanyLogin()
         CompanyMasterBll = Nothing
 

@@ -240,7 +240,7 @@ Public Class frm_PanelleftBM
     ''' queries, which read Director_Master, Company_Master and WIN_App.
     ''' </summary>
     Private Sub LoadDataSetCompanyDetail()
-        Dim Com_bll As New CompanyMaster
+        Dim Com_bll As New W23ACBLL.CompanyMaster
         ds_datacom = Com_bll.GetDataCompanyDetailWordUtil(DbConstring)
         Com_bll = Nothing
     End Sub

@@ -1752,6 +1752,58 @@ Partial Class frm_ShareAllotment
         Me.Controls.Add(Me.lnkFounderPanel)
         Me.Gv_List = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.Gv_List)
+        Me.__n01ba4719c80b6fe911b091a7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n01ba4719c80b6fe911b091a7)
+        Me.__nef6cbd2161eaea7943ce8693 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.__nef6cbd2161eaea7943ce8693)
+        Me.__nf299791cddd3d6664f667084 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.__nf299791cddd3d6664f667084)
+        Me.__nf9535535516e208e35e9c0e7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nf9535535516e208e35e9c0e7)
+        Me.__na12871fee210fb8619291eae = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__na12871fee210fb8619291eae)
+        Me.__n9652595f37edd08c51dfa265 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n9652595f37edd08c51dfa265)
+        Me.__n1f18d650d205d71d934c3646 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n1f18d650d205d71d934c3646)
+        Me.__nffe679bb831c95b67dc17819 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__nffe679bb831c95b67dc17819)
+        Me.__n50cff72c8e550546d661ec23 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n50cff72c8e550546d661ec23)
+        Me.__n7cb7c4547cf2653590d7a9ac = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n7cb7c4547cf2653590d7a9ac)
+        Me.__n452ba1ddef80246c48be7690 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n452ba1ddef80246c48be7690)
+        Me.__n68aa2e2ee5dff96e3355e6c7 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n68aa2e2ee5dff96e3355e6c7)
+        Me.__nd2b626dae0c97499d0cc2bdc = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd2b626dae0c97499d0cc2bdc)
+        Me.__n5c6037e17112ad2502ced33a = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n5c6037e17112ad2502ced33a)
+        Me.__n76041893ded822cad95e7825 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__n76041893ded822cad95e7825)
+        Me.__nd26b715881de3752c4e857a1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
+        Me.__ndf5a59a3fc11519aaa5e9566 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.__ndf5a59a3fc11519aaa5e9566)
+        Me.__nbd4fc42a21f1f860a1030e6e = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.__nbd4fc42a21f1f860a1030e6e)
+        Me.txtSharesPerCertificate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtSharesPerCertificate)
+        Me.pnlCertificate = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlCertificate)
+        Me.txtAmountPaid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmountPaid)
+        Me.txtPicked = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPicked)
+        Me.txtAdjusted = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAdjusted)
+        Me.txtNotAdjusted = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNotAdjusted)
+        Me.txtGrossTotal = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtGrossTotal)
+        Me.mcb_YearEnd = New WebControl.WebCombo()
+        Me.Controls.Add(Me.mcb_YearEnd)
 
 End Sub
     Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
@@ -1873,4 +1925,30 @@ End Sub
     Friend WithEvents btnDeleteCapitalDetails As System.Windows.Forms.Button
     Friend WithEvents lnkFounderPanel As WebControl.WebTextBox
     Friend WithEvents Gv_List As GenericDataGridView.GenericDataGridView
+    Friend WithEvents __n01ba4719c80b6fe911b091a7 As WebControl.WebTextBox
+    Friend WithEvents __nef6cbd2161eaea7943ce8693 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __nf299791cddd3d6664f667084 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents __nf9535535516e208e35e9c0e7 As WebControl.WebTextBox
+    Friend WithEvents __na12871fee210fb8619291eae As WebControl.WebTextBox
+    Friend WithEvents __n9652595f37edd08c51dfa265 As WebControl.WebTextBox
+    Friend WithEvents __n1f18d650d205d71d934c3646 As WebControl.WebTextBox
+    Friend WithEvents __nffe679bb831c95b67dc17819 As WebControl.WebCheckBox
+    Friend WithEvents __n50cff72c8e550546d661ec23 As WebControl.WebTextBox
+    Friend WithEvents __n7cb7c4547cf2653590d7a9ac As WebControl.WebTextBox
+    Friend WithEvents __n452ba1ddef80246c48be7690 As WebControl.WebTextBox
+    Friend WithEvents __n68aa2e2ee5dff96e3355e6c7 As WebControl.WebTextBox
+    Friend WithEvents __nd2b626dae0c97499d0cc2bdc As WebControl.WebTextBox
+    Friend WithEvents __n5c6037e17112ad2502ced33a As WebControl.WebTextBox
+    Friend WithEvents __n76041893ded822cad95e7825 As WebControl.WebTextBox
+    Friend WithEvents __nd26b715881de3752c4e857a1 As WebControl.WebTextBox
+    Friend WithEvents __ndf5a59a3fc11519aaa5e9566 As WebControl.WebCheckBox
+    Friend WithEvents __nbd4fc42a21f1f860a1030e6e As WebControl.WebTextBox
+    Friend WithEvents txtSharesPerCertificate As WebControl.WebTextBox
+    Friend WithEvents pnlCertificate As System.Windows.Forms.Panel
+    Friend WithEvents txtAmountPaid As WebControl.WebTextBox
+    Friend WithEvents txtPicked As WebControl.WebTextBox
+    Friend WithEvents txtAdjusted As WebControl.WebTextBox
+    Friend WithEvents txtNotAdjusted As WebControl.WebTextBox
+    Friend WithEvents txtGrossTotal As WebControl.WebTextBox
+    Friend WithEvents mcb_YearEnd As WebControl.WebCombo
 End Class

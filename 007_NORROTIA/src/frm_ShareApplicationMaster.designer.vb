@@ -798,6 +798,178 @@ Partial Class frm_ShareApplicationMaster
         Me.Controls.Add(Me.cml_Director)
         Me.txtApplicantFolioNo = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtApplicantFolioNo)
+        Me.txtName_Holder = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtName_Holder)
+        Me.btnCopyBatch = New System.Windows.Forms.Button()
+        Me.Controls.Add(Me.btnCopyBatch)
+        Me.txtAltName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAltName)
+        Me.cmb_designation = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_designation)
+        Me.cmb_Position = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Position)
+        Me.cmb_Category = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Category)
+        Me.txtNew_Holder = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNew_Holder)
+        Me.txtOld_Holder = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOld_Holder)
+        Me.txtNew_IC_no = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNew_IC_no)
+        Me.txtOld_IC_no = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtOld_IC_no)
+        Me.txtnew_Lla_No = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnew_Lla_No)
+        Me.txt_LLA = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_LLA)
+        Me.txtPassport_No = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtPassport_No)
+        Me.cmb_Nat = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Nat)
+        Me.cmb_Race = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Race)
+        Me.cmb_Search_ID = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Search_ID)
+        Me.cmb_From_Year = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_From_Year)
+        Me.cmb_To_year = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_To_year)
+        Me.cmb_ServiceType = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_ServiceType)
+        Me.cmb_DirectorApplicantNT1 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_DirectorApplicantNT1)
+        Me.txt_CompanyID_SldBy_Dummytextbox = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_CompanyID_SldBy_Dummytextbox)
+        Me.txtAllotment = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAllotment)
+        Me.RBS3 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RBS3)
+        Me.nmtbAllotment = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nmtbAllotment)
+        Me.dttpBackDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dttpBackDate)
+        Me.nmDailyRate = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nmDailyRate)
+        Me.nmDaysDelay = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.nmDaysDelay)
+        Me.txtShareholderCategory = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtShareholderCategory)
+        Me.txtNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNoOfShares)
+        Me.txtAmountPaid = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmountPaid)
+        Me.txtAmountDue = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtAmountDue)
+        Me.RBS2 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.RBS2)
+        Me.rbCategoryOther = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rbCategoryOther)
+        Me.npcm_dtm = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.npcm_dtm)
+        Me.txtMode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtMode)
+        Me.cmb_SYOZOKU_NISPA_Code = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_SYOZOKU_NISPA_Code)
+        Me.rb_BunriKaz_Jyouto = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_BunriKaz_Jyouto)
+        Me.txt_Tanka_JyoutoKin = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Tanka_JyoutoKin)
+        Me.txt_NISSOU_Gyousha_Meisho_1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_NISSOU_Gyousha_Meisho_1)
+        Me.cmb_GyoushaClass = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_GyoushaClass)
+        Me.cmb_GyoushaPriorityLevel = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_GyoushaPriorityLevel)
+        Me.dtp_Date_1 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Date_1)
+        Me.dtp_Date_2 = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtp_Date_2)
+        Me.txt_fatca_kana = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_fatca_kana)
+        Me.txt_fatca_kanji = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_fatca_kanji)
+        Me.txt_26_tokusokuhouzinkabusuu1 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_26_tokusokuhouzinkabusuu1)
+        Me.txt_26_tokusokuhouzinkabusuu2 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_26_tokusokuhouzinkabusuu2)
+        Me.txt_26_tokusokuhouzinkabusuu3 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_26_tokusokuhouzinkabusuu3)
+        Me.txt_26_tokusokuhouzinkabusuu4 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_26_tokusokuhouzinkabusuu4)
+        Me.txt_Koumoku_01 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_01)
+        Me.rb_Sentaku_01 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Sentaku_01)
+        Me.rb_Sentaku_02 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Sentaku_02)
+        Me.rb_Sentaku_03 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Sentaku_03)
+        Me.txt_Koumoku_02 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_02)
+        Me.rb_Sentaku_04 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Sentaku_04)
+        Me.rb_Sentaku_05 = New WebControl.WebRadioButton()
+        Me.Controls.Add(Me.rb_Sentaku_05)
+        Me.txt_Koumoku_03 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_03)
+        Me.txt_Koumoku_04 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_04)
+        Me.txt_Koumoku_05 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_05)
+        Me.txt_Koumoku_06 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_06)
+        Me.txt_Koumoku_07 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_07)
+        Me.txt_Koumoku_08 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_08)
+        Me.txt_Koumoku_09 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_09)
+        Me.txt_Koumoku_10 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_10)
+        Me.txt_Koumoku_11 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_11)
+        Me.txt_Koumoku_12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_12)
+        Me.txt_Koumoku_13 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_Koumoku_13)
+        Me.grp_Nyuryoku = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grp_Nyuryoku)
+        Me.cmb_Sentaku_01 = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmb_Sentaku_01)
+        Me.grpMemberSearch = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpMemberSearch)
+        Me.txtFolioNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtFolioNo)
+        Me.txtCertificateNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCertificateNo)
+        Me.txtNomineeName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtNomineeName)
+        Me.txtGuardianName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtGuardianName)
+        Me.grpApplicantDetails = New System.Windows.Forms.GroupBox()
+        Me.Controls.Add(Me.grpApplicantDetails)
+        Me.pnlCompanyLookup = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlCompanyLookup)
+        Me.lblCompanyLookup = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblCompanyLookup)
+        Me.txtCompanyName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanyName)
+        Me.txtCompanySearch = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanySearch)
+        Me.txtCompanyCode = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtCompanyCode)
+        Me.lblMemberLookup = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMemberLookup)
+        Me.lblMemberSearch = New System.Windows.Forms.Label()
+        Me.Controls.Add(Me.lblMemberSearch)
+        Me.pnlMemberLookup = New System.Windows.Forms.Panel()
+        Me.Controls.Add(Me.pnlMemberLookup)
+        Me.txtChequeNo = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtChequeNo)
+        Me.txtBankName = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtBankName)
+        Me.cboShareClass = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cboShareClass)
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cmbAllotmentList As WebControl.WebCombo
@@ -846,4 +1018,90 @@ Partial Class frm_ShareApplicationMaster
     Friend WithEvents cml_CandidateType As WebControl.WebCombo
     Friend WithEvents cml_Director As WebControl.WebTextBox
     Friend WithEvents txtApplicantFolioNo As WebControl.WebTextBox
+    Friend WithEvents txtName_Holder As WebControl.WebTextBox
+    Friend WithEvents btnCopyBatch As System.Windows.Forms.Button
+    Friend WithEvents txtAltName As WebControl.WebTextBox
+    Friend WithEvents cmb_designation As WebControl.WebCombo
+    Friend WithEvents cmb_Position As WebControl.WebCombo
+    Friend WithEvents cmb_Category As WebControl.WebCombo
+    Friend WithEvents txtNew_Holder As WebControl.WebTextBox
+    Friend WithEvents txtOld_Holder As WebControl.WebTextBox
+    Friend WithEvents txtNew_IC_no As WebControl.WebTextBox
+    Friend WithEvents txtOld_IC_no As WebControl.WebTextBox
+    Friend WithEvents txtnew_Lla_No As WebControl.WebTextBox
+    Friend WithEvents txt_LLA As WebControl.WebTextBox
+    Friend WithEvents txtPassport_No As WebControl.WebTextBox
+    Friend WithEvents cmb_Nat As WebControl.WebCombo
+    Friend WithEvents cmb_Race As WebControl.WebCombo
+    Friend WithEvents cmb_Search_ID As WebControl.WebCombo
+    Friend WithEvents cmb_From_Year As WebControl.WebCombo
+    Friend WithEvents cmb_To_year As WebControl.WebCombo
+    Friend WithEvents cmb_ServiceType As WebControl.WebCombo
+    Friend WithEvents cmb_DirectorApplicantNT1 As WebControl.WebCombo
+    Friend WithEvents txt_CompanyID_SldBy_Dummytextbox As WebControl.WebTextBox
+    Friend WithEvents txtAllotment As WebControl.WebTextBox
+    Friend WithEvents RBS3 As WebControl.WebCheckBox
+    Friend WithEvents nmtbAllotment As WebControl.WebTextBox
+    Friend WithEvents dttpBackDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents nmDailyRate As WebControl.WebTextBox
+    Friend WithEvents nmDaysDelay As WebControl.WebTextBox
+    Friend WithEvents txtShareholderCategory As WebControl.WebTextBox
+    Friend WithEvents txtNoOfShares As WebControl.WebTextBox
+    Friend WithEvents txtAmountPaid As WebControl.WebTextBox
+    Friend WithEvents txtAmountDue As WebControl.WebTextBox
+    Friend WithEvents RBS2 As WebControl.WebCheckBox
+    Friend WithEvents rbCategoryOther As WebControl.WebRadioButton
+    Friend WithEvents npcm_dtm As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtMode As WebControl.WebTextBox
+    Friend WithEvents cmb_SYOZOKU_NISPA_Code As WebControl.WebCombo
+    Friend WithEvents rb_BunriKaz_Jyouto As WebControl.WebRadioButton
+    Friend WithEvents txt_Tanka_JyoutoKin As WebControl.WebTextBox
+    Friend WithEvents txt_NISSOU_Gyousha_Meisho_1 As WebControl.WebTextBox
+    Friend WithEvents cmb_GyoushaClass As WebControl.WebCombo
+    Friend WithEvents cmb_GyoushaPriorityLevel As WebControl.WebCombo
+    Friend WithEvents dtp_Date_1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtp_Date_2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_fatca_kana As WebControl.WebTextBox
+    Friend WithEvents txt_fatca_kanji As WebControl.WebTextBox
+    Friend WithEvents txt_26_tokusokuhouzinkabusuu1 As WebControl.WebTextBox
+    Friend WithEvents txt_26_tokusokuhouzinkabusuu2 As WebControl.WebTextBox
+    Friend WithEvents txt_26_tokusokuhouzinkabusuu3 As WebControl.WebTextBox
+    Friend WithEvents txt_26_tokusokuhouzinkabusuu4 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_01 As WebControl.WebTextBox
+    Friend WithEvents rb_Sentaku_01 As WebControl.WebRadioButton
+    Friend WithEvents rb_Sentaku_02 As WebControl.WebRadioButton
+    Friend WithEvents rb_Sentaku_03 As WebControl.WebRadioButton
+    Friend WithEvents txt_Koumoku_02 As WebControl.WebTextBox
+    Friend WithEvents rb_Sentaku_04 As WebControl.WebRadioButton
+    Friend WithEvents rb_Sentaku_05 As WebControl.WebRadioButton
+    Friend WithEvents txt_Koumoku_03 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_04 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_05 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_06 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_07 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_08 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_09 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_10 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_11 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_12 As WebControl.WebTextBox
+    Friend WithEvents txt_Koumoku_13 As WebControl.WebTextBox
+    Friend WithEvents grp_Nyuryoku As System.Windows.Forms.GroupBox
+    Friend WithEvents cmb_Sentaku_01 As WebControl.WebCombo
+    Friend WithEvents grpMemberSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents txtFolioNo As WebControl.WebTextBox
+    Friend WithEvents txtCertificateNo As WebControl.WebTextBox
+    Friend WithEvents txtNomineeName As WebControl.WebTextBox
+    Friend WithEvents txtGuardianName As WebControl.WebTextBox
+    Friend WithEvents grpApplicantDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlCompanyLookup As System.Windows.Forms.Panel
+    Friend WithEvents lblCompanyLookup As System.Windows.Forms.Label
+    Friend WithEvents txtCompanyName As WebControl.WebTextBox
+    Friend WithEvents txtCompanySearch As WebControl.WebTextBox
+    Friend WithEvents txtCompanyCode As WebControl.WebTextBox
+    Friend WithEvents lblMemberLookup As System.Windows.Forms.Label
+    Friend WithEvents lblMemberSearch As System.Windows.Forms.Label
+    Friend WithEvents pnlMemberLookup As System.Windows.Forms.Panel
+    Friend WithEvents txtChequeNo As WebControl.WebTextBox
+    Friend WithEvents txtBankName As WebControl.WebTextBox
+    Friend WithEvents cboShareClass As WebControl.WebCombo
 End Class

@@ -1108,6 +1108,24 @@ Partial Class frm_SharePaymentDetail
         Me.Controls.Add(Me.grdAdvance_Other_Insurance)
         Me.grdAdvance_Total = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.grdAdvance_Total)
+        Me.enmAction = New AxDSOFramer.AxFramerControl()
+        Me.Controls.Add(Me.enmAction)
+        Me.R11Xxvn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.R11Xxvn)
+        Me.R11Fxvn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.R11Fxvn)
+        Me.R11OOxvn = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.R11OOxvn)
+        Me.dtpAltNP_PayDate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dtpAltNP_PayDate)
+        Me.chkAltNP_PayFlagDate1 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkAltNP_PayFlagDate1)
+        Me.chkAltNP_PayFlagDate2 = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkAltNP_PayFlagDate2)
+        Me.chkAltNP_CallInvestment = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkAltNP_CallInvestment)
+        Me.chkAltNP_NOCallInvestment = New System.Windows.Forms.CheckBox()
+        Me.Controls.Add(Me.chkAltNP_NOCallInvestment)
         Me.ResumeLayout(False)
 
     End Sub
@@ -1209,4 +1227,13 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents grdAdvance_Life_Insurance As System.Windows.Forms.DataGridView
     Friend WithEvents grdAdvance_Other_Insurance As System.Windows.Forms.DataGridView
     Friend WithEvents grdAdvance_Total As System.Windows.Forms.DataGridView
+    Friend WithEvents enmAction As AxDSOFramer.AxFramerControl
+    Friend WithEvents R11Xxvn As WebControl.WebCheckBox
+    Friend WithEvents R11Fxvn As WebControl.WebCheckBox
+    Friend WithEvents R11OOxvn As WebControl.WebCheckBox
+    Friend WithEvents dtpAltNP_PayDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkAltNP_PayFlagDate1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAltNP_PayFlagDate2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAltNP_CallInvestment As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAltNP_NOCallInvestment As System.Windows.Forms.CheckBox
 End Class

@@ -253,7 +253,7 @@ Public Class frm_Splash
 
 
     Private Sub CheckCDExst()
-        Dim clsCPM As New CompanyMaster
+        Dim clsCPM As New W23ACBLL.CompanyMaster
         If clsCPM.CheckCompanyExist() = False Then
             Me.Hide()
             If Me.Visible Then

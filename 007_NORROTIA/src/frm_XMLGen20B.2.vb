@@ -2388,6 +2388,58 @@ Partial Class frm_XMLGen20B
         Me.Controls.Add(Me.dtp_start_date)
         Me.dtp_enddate = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtp_enddate)
+        Me.CBasic_report_approved = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CBasic_report_approved)
+        Me.DTBasic_report_approved_on = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTBasic_report_approved_on)
+        Me.TabControlInfo = New System.Windows.Forms.TabControl()
+        Me.Controls.Add(Me.TabControlInfo)
+        Me.DTBasic_Beginning_year = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.DTBasic_Beginning_year)
+        Me.CBDir34_date_given = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CBDir34_date_given)
+        Me.DTDir34_date = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.DTDir34_date)
+        Me.DG_Basic_Info = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DG_Basic_Info)
+        Me.TX_NumShare_Sub = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TX_NumShare_Sub)
+        Me.DG_Audit_Dir34 = New GenericDataGridView.GenericDataGridView()
+        Me.Controls.Add(Me.DG_Audit_Dir34)
+        Me.TXDir34_number_of_fully_paid_bonus_share = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TXDir34_number_of_fully_paid_bonus_share)
+        Me.CBDir35 = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CBDir35)
+        Me.CBDir36 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CBDir36)
+        Me.CBDir37 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CBDir37)
+        Me.CBasic_directors_confirmation = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CBasic_directors_confirmation)
+        Me.TxBasic_in_part_III_explanation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxBasic_in_part_III_explanation)
+        Me.TxBasic_in_part_V_explanation = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.TxBasic_in_part_V_explanation)
+        Me.CBasic_in_part_III = New WebControl.WebCheckBox()
+        Me.Controls.Add(Me.CBasic_in_part_III)
+        Me.CB_ifrs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.CB_ifrs)
+        Me.dg_auditorqua = New System.Windows.Forms.DataGridView()
+        Me.Controls.Add(Me.dg_auditorqua)
+        Me.dt_q1startdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dt_q1startdate)
+        Me.txt_noofdays = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_noofdays)
+        Me.dt_q2startdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dt_q2startdate)
+        Me.dt_q3startdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dt_q3startdate)
+        Me.txt_linkcs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_linkcs)
+        Me.txt_guidance = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txt_guidance)
+        Me.dt_membershipdate = New System.Windows.Forms.DateTimePicker()
+        Me.Controls.Add(Me.dt_membershipdate)
         Me.ResumeLayout(False)
 
     End Sub
@@ -2413,4 +2465,30 @@ Partial Class frm_XMLGen20B
     Friend WithEvents dtp_prev_bal_sheet_dt As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtp_start_date As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtp_enddate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CBasic_report_approved As WebControl.WebCheckBox
+    Friend WithEvents DTBasic_report_approved_on As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabControlInfo As System.Windows.Forms.TabControl
+    Friend WithEvents DTBasic_Beginning_year As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CBDir34_date_given As WebControl.WebCheckBox
+    Friend WithEvents DTDir34_date As WebControl.WebCheckBox
+    Friend WithEvents DG_Basic_Info As GenericDataGridView.GenericDataGridView
+    Friend WithEvents TX_NumShare_Sub As WebControl.WebTextBox
+    Friend WithEvents DG_Audit_Dir34 As GenericDataGridView.GenericDataGridView
+    Friend WithEvents TXDir34_number_of_fully_paid_bonus_share As WebControl.WebTextBox
+    Friend WithEvents CBDir35 As WebControl.WebCheckBox
+    Friend WithEvents CBDir36 As WebControl.WebTextBox
+    Friend WithEvents CBDir37 As WebControl.WebTextBox
+    Friend WithEvents CBasic_directors_confirmation As WebControl.WebCheckBox
+    Friend WithEvents TxBasic_in_part_III_explanation As WebControl.WebTextBox
+    Friend WithEvents TxBasic_in_part_V_explanation As WebControl.WebTextBox
+    Friend WithEvents CBasic_in_part_III As WebControl.WebCheckBox
+    Friend WithEvents CB_ifrs As WebControl.WebTextBox
+    Friend WithEvents dg_auditorqua As System.Windows.Forms.DataGridView
+    Friend WithEvents dt_q1startdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_noofdays As WebControl.WebTextBox
+    Friend WithEvents dt_q2startdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dt_q3startdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txt_linkcs As WebControl.WebTextBox
+    Friend WithEvents txt_guidance As WebControl.WebTextBox
+    Friend WithEvents dt_membershipdate As System.Windows.Forms.DateTimePicker
 End Class

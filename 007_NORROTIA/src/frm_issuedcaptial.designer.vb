@@ -1707,96 +1707,32 @@ Partial Class frm_issuedcaptial
         Me.Controls.Add(Me.txtsecuritiespremiumacc)
         Me.lvwshrsdetails = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lvwshrsdetails)
-        Me.Label40 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label40)
-        Me.txtaccinfo = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtaccinfo)
-        Me.txtrefno = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtrefno)
-        Me.Label38 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label38)
-        Me.txtdeclaredby = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtdeclaredby)
-        Me.txtcoraddr = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtcoraddr)
-        Me.Label36 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label36)
-        Me.txtwithname = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtwithname)
-        Me.txtconfirmedby = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtconfirmedby)
-        Me.Label32 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label32)
-        Me.txtdecno = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtdecno)
-        Me.txtwithid = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtwithid)
-        Me.Label29 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label29)
-        Me.Label28 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label28)
-        Me.datewithag = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.datewithag)
-        Me.dateauthor = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.dateauthor)
-        Me.Label33 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label33)
-        Me.cmbAuthoredSign = New WebControl.WebComboBox()
-        Me.Controls.Add(Me.cmbAuthoredSign)
-        Me.txtfacno = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtfacno)
-        Me.Label30 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label30)
-        Me.Label37 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label37)
-        Me.cmdnew = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.cmdnew)
-        Me.lblphone = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.lblphone)
-        Me.cmdRemove = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.cmdRemove)
-        Me.cmdsave = New WebControl.WebCheckBox()
-        Me.Controls.Add(Me.cmdsave)
-        Me.lvw_main = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.lvw_main)
-        Me.UnauditeClose = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.UnauditeClose)
-        Me.AuditeClose = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.AuditeClose)
-        Me.W23CXBRL = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.W23CXBRL)
-        Me.TFBCode = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.TFBCode)
-        Me.CloseName = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.CloseName)
-        Me.Label39 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label39)
-        Me.cmbauthor = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmbauthor)
-        Me.Label73 = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.Label73)
-        Me.txtdeclaration = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtdeclaration)
-        Me.txtnotes = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtnotes)
-        Me.txtresolver = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtresolver)
-        Me.txtassumptions = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtassumptions)
-        Me.txtcustodian = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtcustodian)
-        Me.txtcourtplace = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtcourtplace)
-        Me.txtcourt = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtcourt)
-        Me.txtfshownames = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtfshownames)
-        Me.txtfmangernames = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtfmangernames)
-        Me.txtfadd = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtfadd)
-        Me.txtfaccname = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txtfaccname)
+        Me.cmbtypeof_shrs = New WebControl.WebCombo()
+        Me.Controls.Add(Me.cmbtypeof_shrs)
+        Me.txtnumerofeqshrs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnumerofeqshrs)
+        Me.txtnumbrofprefshrs = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnumbrofprefshrs)
+        Me.txtnumberoffullyshrsallot = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.txtnumberoffullyshrsallot)
+        Me.pn_txt_ControlIssuedCapital = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlIssuedCapital)
+        Me.pn_txt_Option1HolderNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1HolderNoOfShares)
+        Me.pn_txt_ControlPrivatePlacementExpense = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlPrivatePlacementExpense)
+        Me.pn_txt_Option1ShareOptionNoOfShares = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1ShareOptionNoOfShares)
+        Me.pn_txt_ShareOptionNotes34 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ShareOptionNotes34)
+        Me.cmb_Unit = New WebControl.WebComboBox()
+        Me.Controls.Add(Me.cmb_Unit)
+        Me.pn_txt_Treasurysharescostreducedfromshareholdersequity = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Treasurysharescostreducedfromshareholdersequity)
+        Me.pn_txt_ControlTotalPreviousYear = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_ControlTotalPreviousYear)
+        Me.pn_txt_Option1SharePremiumNotes12 = New WebControl.WebTextBox()
+        Me.Controls.Add(Me.pn_txt_Option1SharePremiumNotes12)
 
     End Sub
     Friend WithEvents shareallotfixbt As System.Windows.Forms.Button
@@ -1851,20 +1787,20 @@ Partial Class frm_issuedcaptial
     Friend WithEvents datewithag As System.Windows.Forms.DateTimePicker
     Friend WithEvents dateauthor As WebControl.WebTextBox
     Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents cmbAuthoredSign As WebControl.WebComboBox
+    Friend WithEvents cmbAuthoredSign As WebControl.WebCombo
     Friend WithEvents txtfacno As WebControl.WebTextBox
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents cmdnew As WebControl.WebCheckBox
-    Friend WithEvents lblphone As WebControl.WebTextBox
+    Friend WithEvents cmdnew As System.Windows.Forms.Button
+    Friend WithEvents lblphone As System.Windows.Forms.Label
     Friend WithEvents cmdRemove As System.Windows.Forms.Button
-    Friend WithEvents cmdsave As WebControl.WebCheckBox
+    Friend WithEvents cmdsave As System.Windows.Forms.Button
     Friend WithEvents lvw_main As System.Windows.Forms.ListView
-    Friend WithEvents UnauditeClose As WebControl.WebTextBox
-    Friend WithEvents AuditeClose As WebControl.WebTextBox
-    Friend WithEvents W23CXBRL As WebControl.WebTextBox
-    Friend WithEvents TFBCode As WebControl.WebTextBox
-    Friend WithEvents CloseName As WebControl.WebTextBox
+    Friend WithEvents UnauditeClose As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AuditeClose As System.Windows.Forms.ColumnHeader
+    Friend WithEvents W23CXBRL As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TFBCode As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CloseName As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents cmbauthor As WebControl.WebCombo
     Friend WithEvents Label73 As System.Windows.Forms.Label
@@ -1879,4 +1815,17 @@ Partial Class frm_issuedcaptial
     Friend WithEvents txtfmangernames As WebControl.WebTextBox
     Friend WithEvents txtfadd As WebControl.WebTextBox
     Friend WithEvents txtfaccname As WebControl.WebTextBox
+    Friend WithEvents cmbtypeof_shrs As WebControl.WebCombo
+    Friend WithEvents txtnumerofeqshrs As WebControl.WebTextBox
+    Friend WithEvents txtnumbrofprefshrs As WebControl.WebTextBox
+    Friend WithEvents txtnumberoffullyshrsallot As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlIssuedCapital As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1HolderNoOfShares As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlPrivatePlacementExpense As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1ShareOptionNoOfShares As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ShareOptionNotes34 As WebControl.WebTextBox
+    Friend WithEvents cmb_Unit As WebControl.WebComboBox
+    Friend WithEvents pn_txt_Treasurysharescostreducedfromshareholdersequity As WebControl.WebTextBox
+    Friend WithEvents pn_txt_ControlTotalPreviousYear As WebControl.WebTextBox
+    Friend WithEvents pn_txt_Option1SharePremiumNotes12 As WebControl.WebTextBox
 End Class

@@ -102,7 +102,7 @@ Partial Public Class uc_MdiMain
         Dim RetVal As Boolean = True
         Try
             Dim dtCompany As DataSet
-            Dim objCompanyMasterBLL As New CompanyMaster
+            Dim objCompanyMasterBLL As New W23ACBLL.CompanyMaster
             dtCompany = objCompanyMasterBLL.GetCompanydata(CLSCompny.c_CoRegNo)
             ' Only row 0 is examined; when CompanyMaster1 has no rows every check is skipped and
             ' the function returns True.

@@ -3,24 +3,24 @@
 ' value of its type ("" or 0).
 Namespace Global.A
 
-    Friend NotInheritable Class k
-        Friend Shared Function sj(ByVal n As Integer) As String
+    Friend Module k
+        Friend Function sj(ByVal n As Integer) As String
             Return ""
         End Function
-    End Class
+    End Module
 
-    Friend NotInheritable Class j
-        Friend Shared Function re(ByVal n As Integer) As Integer
+    Friend Module j
+        Friend Function re(ByVal n As Integer) As Integer
             Return 0
         End Function
 
-        Friend Shared Function aaos(ByVal n As Integer) As Double
+        Friend Function aaos(ByVal n As Integer) As Double
             Return 0
         End Function
 
-        Friend Shared Function aaor(ByVal n As Integer) As Single
+        Friend Function aaor(ByVal n As Integer) As Single
             Return 0
         End Function
-    End Class
+    End Module
 
 End Namespace

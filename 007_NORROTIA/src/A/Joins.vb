@@ -4,54 +4,54 @@
 ' formCollection, vvi the demo flag.
 Namespace Global.A
 
-    Friend NotInheritable Class ea
-        Friend Shared Function vxv(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Module ea
+        Friend Function vxv(ByVal value As Object, ByVal defaultValue As Object) As Object
             Return WebControlCS.UtilHelper.CheckNull(value, defaultValue)
         End Function
 
-        Friend Shared Function aazp(ByVal value As Object) As String
+        Friend Function aazp(ByVal value As Object) As String
             Return WebControlCS.UtilHelper.ToStr(value)
         End Function
 
         ''' <summary>The text is placed between single quotes in a DataTable filter, so its quotes are doubled.</summary>
-        Friend Shared Function aazw(ByVal value As String) As String
+        Friend Function aazw(ByVal value As String) As String
             Return value.Replace("'", "''")
         End Function
 
         ''' <summary>Joins the parts of a name that are not empty, one space apart.</summary>
-        Friend Shared Function vxz(ByVal first As String, ByVal middle As String, ByVal last As String) As String
+        Friend Function vxz(ByVal first As String, ByVal middle As String, ByVal last As String) As String
             Return String.Join(" ", New String() {first, middle, last}.Select(Function(p) Trim(p)).Where(Function(p) p <> "").ToArray())
         End Function
-    End Class
+    End Module
 
-    Friend NotInheritable Class dy
-        Friend Shared ReadOnly Property vvc As String
+    Friend Module dy
+        Friend ReadOnly Property vvc As String
             Get
                 Return NORROTIA.M_APP_NAME
             End Get
         End Property
 
-        Friend Shared ReadOnly Property vvs As Integer
+        Friend ReadOnly Property vvs As Integer
             Get
                 Return NORROTIA.CLSCompny.c_CompId
             End Get
         End Property
 
-        Friend Shared ReadOnly Property vvi As Boolean
+        Friend ReadOnly Property vvi As Boolean
             Get
                 Return NORROTIA.gg_AppDemo
             End Get
         End Property
-    End Class
+    End Module
 
-    Friend NotInheritable Class dx
-        Friend Shared ReadOnly Property vqv As NORROTIA.MdiMain
+    Friend Module dx
+        Friend ReadOnly Property vqv As NORROTIA.MdiMain
             Get
                 Return NORROTIA.gg_MdiMain
             End Get
         End Property
 
-        Friend Shared Property vur As NORROTIA.frm_ShareApplicationMaster
+        Friend Property vur As NORROTIA.frm_ShareApplicationMaster
             Get
                 Return NORROTIA.formCollection.frmShareApplicationMaster
             End Get
@@ -59,13 +59,13 @@ Namespace Global.A
                 NORROTIA.formCollection.frmShareApplicationMaster = value
             End Set
         End Property
-    End Class
+    End Module
 
-    Friend NotInheritable Class eb
+    Friend Module eb
         ''' <summary>True when the text is a date.</summary>
-        Friend Shared Function vyt(ByVal value As String) As Boolean
+        Friend Function vyt(ByVal value As String) As Boolean
             Return IsDate(value)
         End Function
-    End Class
+    End Module
 
 End Namespace

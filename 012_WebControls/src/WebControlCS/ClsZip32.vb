@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.IO.Compression
 
 Namespace WebControlCS
-    ''' <summary>Unpacks the backup archives (zip files) that the restore screens read.</summary>
+    ''' <summary>Packs and unpacks the backup archives (zip files) that the backup and restore screens write and read.</summary>
     Public Class ClsZip32
         ''' <summary>Extracts every entry of the zip file into the folder (made if missing), overwriting files already there.</summary>
         Public Sub DecompressZipSell32(ByVal zipFile As String, ByVal targetFolder As String)
@@ -20,6 +20,12 @@ Namespace WebControlCS
                     End If
                 Next
             End Using
+        End Sub
+
+        ''' <summary>Zips every file under the folder into the zip file, replacing a zip file already there.</summary>
+        Public Sub CompressFolderSell32(ByVal folder As String, ByVal zipFile As String)
+            If File.Exists(zipFile) Then File.Delete(zipFile)
+            Compression.ZipFile.CreateFromDirectory(folder, zipFile)
         End Sub
     End Class
 End Namespace

@@ -1,0 +1,141 @@
+Imports System.IO
+Imports W23ACBLL
+Imports W23ACDALC
+Imports Xunit
+
+Namespace Bll
+    ''' <summary>
+    ''' The save and load jobs of the screens as they reach the database: a business class of
+    ''' W23ACBLL -> GetRemotClassObject -> a DALC -> ConClass, on a fresh company database made from
+    ''' the shipped CompositionLayer.sql (the same set-up as Dalc.DalcTests).
+    ''' </summary>
+    Public Class BllTests
+        Implements IDisposable
+
+        Private Const CompId As Integer = 1
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "BllTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            BrasatiaException.BrasatiaException.getObject().DatabaseError = ""
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            DatabaseSetup.DBPath = m_OldPath
+            Try
+                Directory.Delete(m_Folder, True)
+            Catch
+            End Try
+        End Sub
+
+        ''' <summary>What a failed save left in its holder and in the shared one ConClass writes to.</summary>
+        Private Shared Function Why(ByVal ex As BrasatiaException.BrasatiaException) As String
+            Return ex.Message & " " & ex.DatabaseError & " " & BrasatiaException.BrasatiaException.getObject().DatabaseError
+        End Function
+
+        <Fact>
+        Public Sub GroupSavedAsFrmGroupMasterDoesIsListedAndReportedSaved()
+            Dim bll As New GroupMaster_BLL
+            bll.Data_GroupMaster.Id = 0
+            bll.Data_GroupMaster.GroupName = "Sharma Group"
+            bll.Data_GroupMaster.Town = "Pune"
+            bll.Data_GroupMaster.Pincode = "411001"
+            bll.AddDesigList()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert_GMaster(ex), Why(ex))
+
+            Dim rows = New GroupMaster_BLL().GroupMaster_GetData().Tables(0).Rows
+            Assert.Equal(1, rows.Count)
+            Assert.Equal("Sharma Group", CStr(rows(0)("GroupName")))
+            Assert.Equal("Pune", CStr(rows(0)("Town")))
+            ' What frm_GroupMaster asks before it saves a group name again.
+            Assert.True(New GroupMaster_BLL().GroupMaster_CheckGroupNameExist("sharma group"))
+            Assert.False(New GroupMaster_BLL().GroupMaster_CheckGroupNameExist("Mehta Group"))
+        End Sub
+
+        <Fact>
+        Public Sub DirectorSavedAsFrmDirectorMasDoesIsReadBackWithItsAddress()
+            Dim bll As New W23ACBLL.DirectorMaster
+            bll.Data_DirectMaster.DIN = "01234567"
+            bll.Data_DirectMaster.FName = "Asha"
+            bll.Data_DirectMaster.LName = "Rao"
+            bll.Data_DirectMaster.PAN = "ABCDE1234F"
+            bll.Data_DirectMaster.DOB = 19700102
+            bll.AddDirectorList()
+            bll.Data_AddressD.Line1 = "12 MG Road"
+            bll.Data_AddressD.City = "Bengaluru"
+            bll.AddDirectorAddress()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(CompId, ex), Why(ex))
+
+            Dim list As DataTable = New W23ACBLL.DirectorMaster().GetDirectorList(CompId).Tables("DirectorMast")
+            Assert.Equal(1, list.Rows.Count)
+            Assert.Equal("01234567", CStr(list.Rows(0)("DIN")))
+            Dim id As Integer = CInt(list.Rows(0)("ID"))
+
+            Dim detail As DataSet = New W23ACBLL.DirectorMaster().Getdetail(id, CompId)
+            Assert.Equal("Asha", CStr(detail.Tables("DirectorMast").Rows(0)("FName")))
+            Assert.Equal("Bengaluru", CStr(detail.Tables("DirectorAddress").Rows(0)("City")))
+
+        End Sub
+
+        <Fact>
+        Public Sub LedgerFolioSavedAsFrmCosDoesIsFoundForItsAllotment()
+            Dim bll As New ShareLedgerFolio_BLL
+            bll.DataShareLedgerFolio.Id = 0
+            bll.DataShareLedgerFolio.AuthcapialMasterId = 3
+            bll.DataShareLedgerFolio.ShareAllotmentId = 5
+            bll.DataShareLedgerFolio.ApplicantMasterId = 8
+            bll.DataShareLedgerFolio.FolioNo = 101
+            bll.DataShareLedgerFolio.CertificNo = "7"
+            bll.DataShareLedgerFolio.DistinctiveNoFrom = "1001"
+            bll.DataShareLedgerFolio.DistinctiveNoTo = "1500"
+            bll.DataShareLedgerFolio.NoofShareInCertific = "500"
+            bll.AddShareLedgerFolio_ParentAdd()
+            bll.AddShareLedgerFolio_ToList()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(ex, CompId), Why(ex))
+            Assert.True(ex.InsertedId > 0)
+
+            ' What the allotment and transfer screens read back from the ledger itself.
+            Assert.True(New ShareLedgerFolio_BLL().IsExistShareFolio(5, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.False(New ShareLedgerFolio_BLL().IsExistShareFolio(6, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
+
+        <Fact>
+        Public Sub Dpt3SavedAsFormDpt3DoesIsReadBackByMaster()
+            Dim bll As New Form_DPT3_BLL
+            bll.Data_Master_Form_DPT3.Id = 0
+            bll.Data_Master_Form_DPT3.Fyear = 2020
+            bll.Data_Master_Form_DPT3.DataInput = "Return of deposits"
+            bll.AddMaster_Form_DPT3()
+            bll.Data_From_DPT3.ID = 0
+            bll.Data_From_DPT3.ElementName = "NetWorth"
+            bll.Data_From_DPT3.DataInput = "250000"
+            bll.AddFrom_DPT3()
+            bll.Data_From_DPT3.ID = 0
+            bll.Data_From_DPT3.ElementName = "Place"
+            bll.Data_From_DPT3.DataInput = "Mumbai"
+            bll.AddFrom_DPT3()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim masterId As Integer = bll.Insert(CompId, ex)
+            Assert.True(masterId > 0, Why(ex))
+
+            Dim master As DataSet = New Form_DPT3_BLL().GetMaster_Form_DPT3(CompId, 2020)
+            Assert.Equal(1, master.Tables(0).Rows.Count)
+            Assert.Equal("Return of deposits", CStr(master.Tables(0).Rows(0)("DataInput")))
+
+            Dim form As DataTable = New Form_DPT3_BLL().GetFrom_DPT3(CompId, masterId).Tables("From_DPT3")
+            Dim values = form.Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r("ElementName")), Function(r) CStr(r("DataInput")))
+            Assert.Equal(2, values.Count)
+            Assert.Equal("250000", values("NetWorth"))
+            Assert.Equal("Mumbai", values("Place"))
+        End Sub
+    End Class
+End Namespace
