@@ -26,6 +26,10 @@ Namespace Scripting
             File.Delete(FileSpec)
         End Sub
 
+        Public Sub CopyFile(ByVal Source As String, ByVal Destination As String, Optional ByVal OverWriteFiles As Boolean = True)
+            File.Copy(Source, Destination, OverWriteFiles)
+        End Sub
+
         ' Unicode True writes UTF-16 (with its byte order mark), False writes ANSI text.
         Public Function CreateTextFile(ByVal FileName As String, Optional ByVal Overwrite As Boolean = True, Optional ByVal Unicode As Boolean = False) As TextStream
             If Not Overwrite AndAlso File.Exists(FileName) Then

@@ -137,5 +137,36 @@ Namespace Bll
             Assert.Equal("250000", values("NetWorth"))
             Assert.Equal("Mumbai", values("Place"))
         End Sub
+
+        <Fact>
+        Public Sub Dpt3SavedAgainWithItsIdsUpdatesInPlace()
+            Dim first As New Form_DPT3_BLL
+            first.Data_Master_Form_DPT3.Id = 0
+            first.Data_Master_Form_DPT3.Fyear = 2021
+            first.AddMaster_Form_DPT3()
+            first.Data_From_DPT3.ID = 0
+            first.Data_From_DPT3.ElementName = "Place"
+            first.Data_From_DPT3.DataInput = "Mumbai"
+            first.AddFrom_DPT3()
+            Dim masterId As Integer = first.Insert(CompId, BrasatiaException.BrasatiaException.getNewObject())
+            Dim rowId As Long = CLng(New Form_DPT3_BLL().GetFrom_DPT3(CompId, masterId).Tables("From_DPT3").Rows(0)("ID"))
+
+            ' FORMDPT_3 keeps the master id and each field's row id in its controls' tags.
+            Dim again As New Form_DPT3_BLL
+            again.Data_Master_Form_DPT3.Id = masterId
+            again.Data_Master_Form_DPT3.Fyear = 2021
+            again.AddMaster_Form_DPT3()
+            again.Data_From_DPT3.ID = rowId
+            again.Data_From_DPT3.ElementName = "Place"
+            again.Data_From_DPT3.DataInput = "Pune"
+            again.AddFrom_DPT3()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.Equal(masterId, again.Insert(CompId, ex))
+
+            Assert.Equal(1, New Form_DPT3_BLL().GetMaster_Form_DPT3(CompId, 2021).Tables(0).Rows.Count)
+            Dim form As DataTable = New Form_DPT3_BLL().GetFrom_DPT3(CompId, masterId).Tables("From_DPT3")
+            Assert.Equal(1, form.Rows.Count)
+            Assert.Equal("Pune", CStr(form.Rows(0)("DataInput")))
+        End Sub
     End Class
 End Namespace
