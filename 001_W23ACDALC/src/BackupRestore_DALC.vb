@@ -29,9 +29,9 @@ Imports BrasatiaException
 #End Region
 #Region "GetAccessPassword"
     ''' <summary>
-    ''' Requests Company.PassKey and Login.LoginName through GetDataSet, which receives column and
-    ''' table names as two parallel lists: entry 0 pairs PassKey with Company, entry 1 pairs
-    ''' LoginName with Login. No CommandText is set here. If the connection does not open or an
+    ''' Requests each company with its id, display name and login id (read by the restore screen),
+    ''' and the Login table, through GetDataSet, which receives the queries and the table names as
+    ''' two parallel lists. No CommandText is set here. If the connection does not open or an
     ''' exception is swallowed, an empty DataSet is returned.
     ''' </summary>
     Public Function GetTempDataAssessee() As System.Data.DataSet
@@ -43,10 +43,10 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("Company.PassKey")
+                Dim iIndex As Integer = alColName.Add("SELECT Company.id AS A23AC_ID_COMPANY, Company.DisplayName AS display_name, Company.CompanyName, AsseesseeLogin.LoginID FROM Company LEFT JOIN AsseesseeLogin ON AsseesseeLogin.AssesseeID = Company.id")
                 Dim aIndex As Integer = alTable.Add("Company")
 
-                Dim iIndex1 As Integer = alColName.Add("Login.LoginName")
+                Dim iIndex1 As Integer = alColName.Add("SELECT * FROM Login")
                 Dim aIndex1 As Integer = alTable.Add("Login")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)
@@ -150,7 +150,7 @@ Imports BrasatiaException
 #End Region
 #Region "GetCompanyList"
     ''' <summary>
-    ''' Requests only Company.CompanyName. Returns an empty DataSet when the connection fails to
+    ''' Requests each company's id, display name and user number (read by the backup screen). Returns an empty DataSet when the connection fails to
     ''' open or an exception is swallowed.
     ''' </summary>
     Public Function GetDataCompanyList() As DataSet
@@ -162,7 +162,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("Company.CompanyName")
+                Dim iIndex As Integer = alColName.Add("SELECT Company.id AS comp_id, Company.DisplayName AS display_name, 0 AS user_no FROM Company")
                 Dim aIndex As Integer = alTable.Add("Company")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)

@@ -86,6 +86,7 @@ Partial Public Class DirectorMasterAddidtionldetails
     ''' must stay after that assignment.
     ''' </summary>
     Public Sub SendOption(ByVal pDirectorMastId As Integer)
+        Dim odz As Object
         Call LoadDirectorDetails()
         A.dv.vpg(WebCombo1)
         Call FillRegistartionNo()
@@ -165,6 +166,7 @@ Partial Public Class DirectorMasterAddidtionldetails
     ''' fetches through DirectorMaster.Getdetailadd into ods.
     ''' </summary>
     Private Sub LoadDirectorDetails() Handles Button3.Click
+        Dim ods As Object
         If odv > A.j.re(462476) Then
             odq = New W23ACBLL.DirectorMaster
             ods = odq.Getdetailadd(odv, A.dy.vvs)

@@ -69,6 +69,7 @@ Partial Public Class FORMDPT_3
     ''' saved record, but only when sMasterRecordId is positive.
     ''' </summary>
     Private Sub Binding()
+        Dim ListValue As ArrayList
         FThread = New frm_wait
         FThread.Show()
         Application.DoEvents()
@@ -105,6 +106,8 @@ Partial Public Class FORMDPT_3
     ''' short-lived BLL instance is used and released.
     ''' </summary>
     Private Sub SetValueTxt() Handles BTLOAD.Click
+        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
+        Dim DtDPT As Object
         If sMasterRecordId > 0 Then
             BLLDPT = New W23ACBLL.Form_DPT3_BLL
             DtDPT = BLLDPT.GetFrom_DPT3(oLGSX.SLoginId, sMasterRecordId)
@@ -116,6 +119,8 @@ Partial Public Class FORMDPT_3
     ''' Stores the reference data in dttmp for the setup steps that follow in Binding.
     ''' </summary>
     Private Sub GetMasterdata()
+        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
+        Dim dttmp As Object
         BLLDPT = New W23ACBLL.Form_DPT3_BLL
         dttmp = BLLDPT.GetMasterdata(oLGSX.SLoginId)
         BLLDPT = Nothing
@@ -127,6 +132,9 @@ Partial Public Class FORMDPT_3
     ''' which already holds the staged master row.
     ''' </summary>
     Private Sub SimpanData()
+        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
+        Dim ListValue As ArrayList
+        Dim msgerr As String
         FThread = New frm_wait
         FThread.Show()
         Me.Refresh()
@@ -171,6 +179,7 @@ Partial Public Class FORMDPT_3
     ''' date converted by DateToNumber, and Fyear is the year taken in SendOption.
     ''' </summary>
     Private Sub SetMasterTable()
+        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
         BLLDPT = New W23ACBLL.Form_DPT3_BLL
         With BLLDPT.Data_Master_Form_DPT3
             .Id = sMasterRecordId

@@ -26,6 +26,7 @@ Partial Public Class FORMDPT_3
 
 
     Private Sub GenerateFormDpt() Handles txtasof9.TextChanged
+        Dim ConstGen As Boolean
         ' The save-and-fill branch below runs only if ConstGen is False when it is checked;
         ' otherwise the demo form opens.
         ConstGen = True

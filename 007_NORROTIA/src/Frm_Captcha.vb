@@ -37,6 +37,7 @@ Public Class frm_Captcha
 
     End Function
     Private Sub btn_VerifyImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_VerifyImage.Click
+        Dim pb_Dca_Captcha As Object
 
         ' Input is trimmed first and must be at least six characters long; longer input is
         ' accepted. Example: " ab12c " trims to five characters and is refused.

@@ -129,6 +129,8 @@ Public Class Frm_Changepassword
     End Function
 
     Private Sub btn_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_save.Click
+        Dim Pwd As Object
+        Dim admin_Pwd As Object
         Dim objEnity As W23ACEntity.Login_Entity
         Dim objToken_BLL As W23ACBLL.Token_BLL
         Dim msg As DialogResult

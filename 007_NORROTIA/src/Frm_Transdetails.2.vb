@@ -79,6 +79,8 @@ Partial Public Class Frm_Transdetails
     ''' negative Id gives "Save".
     ''' </summary>
     Public Sub Sendoption(ByVal Id As Integer, ByVal ApplicantId As Integer)
+        Dim lngapplicantcntrlid As Object
+        Dim lngregvalue As Integer
         Try
             ApplyCultureSettings(Me)
             lngregvalue = Id
@@ -115,6 +117,8 @@ Partial Public Class Frm_Transdetails
         cmb_load_checkpdetails()
     End Sub
     Private Sub Cmb_load_checklgf()
+        Dim Obj_Authcap_BLL As AuthCapital_BLL
+        Dim objBrasatiaException As Object
         ' A fresh exception object is passed into each business-layer call. Both references are
         ' cleared afterwards, so nothing is kept between loads.
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
@@ -129,6 +133,8 @@ Partial Public Class Frm_Transdetails
     End Sub
 
     Private Sub Cmb_load_tolgf()
+        Dim Obj_Frmtransfershare_BLL As Transfershare_BLL
+        Dim ds_Trnsshrform As Object
 
         Obj_Frmtransfershare_BLL = New Transfershare_BLL
         ' Unlike the other loaders, this call takes no exception object. Its result is only stored
@@ -138,6 +144,8 @@ Partial Public Class Frm_Transdetails
 
     End Sub
     Private Sub cmb_load_frmlgf()
+        Dim Obj_shld_BLL As ShareLedgerFolio_BLL
+        Dim objBrasatiaException As Object
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_shld_BLL = New ShareLedgerFolio_BLL
         ' Stores the folio rows that both folio loaders later filter by Transnameid.
@@ -146,6 +154,9 @@ Partial Public Class Frm_Transdetails
         objBrasatiaException = Nothing
     End Sub
     Private Sub cmb_load_topdetails()
+        Dim Obj_shld_BLL As ShareLedgerFolio_BLL
+        Dim ds_tranfrShld As Object
+        Dim objBrasatiaException As Object
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_shld_BLL = New ShareLedgerFolio_BLL
         ds_tranfrShld = Obj_shld_BLL.GetDataListsplist(lngcmpcd, objBrasatiaException)
@@ -153,6 +164,9 @@ Partial Public Class Frm_Transdetails
         objBrasatiaException = Nothing
     End Sub
     Private Sub cmb_load_perdetails()
+        Dim Obj_appmas_BLL As ApplicantMas_BLL
+        Dim ds_clnt As Object
+        Dim objBrasatiaException As Object
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_appmas_BLL = New ApplicantMas_BLL
         ds_clnt = Obj_appmas_BLL.GetDatalist(lngcmpcd, objBrasatiaException)

@@ -178,6 +178,8 @@ Partial Public Class Frm_genrateMGT7
     ''' or data error there.
     ''' </summary>
     Private Sub eye() Handles __nf0f639189843668f480629df.Click, __ndc0e9c3658a1a3ed1ec94274.EditingControlShowing, __ndc0e9c3658a1a3ed1ec94274.MouseClick, __ndc0e9c3658a1a3ed1ec94274.CellMouseClick, __ndc0e9c3658a1a3ed1ec94274.DataError, __n0c5490ca2f6d61c2d410e790.Click, __n7991e5727f4e5f4d6d8e679e.ClickEvent
+        Dim exx As SubsidiaryComp_BLL
+        Dim exy As Object
         exx = New SubsidiaryComp_BLL
         ' The business object is used only for this one FillData call and released at once; the
         ' DataSet it returns stays in exy.
@@ -244,6 +246,8 @@ Partial Public Class Frm_genrateMGT7
     ''' into this run.
     ''' </summary>
     Private Sub eyf() Handles __n0ce3940bebf2b22a5d2108ec.ClickEvent
+        Dim ext As System.Collections.ArrayList
+        Dim exv As System.Collections.ArrayList
 
         ext = New System.Collections.ArrayList
         exv = New System.Collections.ArrayList
@@ -267,6 +271,8 @@ Partial Public Class Frm_genrateMGT7
     ''' and it never reloads the subsidiary grid.
     ''' </summary>
     Private Sub eyg() Handles __ne52a17ac92fe77c8d553d5a4.ClickEvent
+        Dim ext As System.Collections.ArrayList
+        Dim exv As System.Collections.ArrayList
 
         ext = New System.Collections.ArrayList
         exv = New System.Collections.ArrayList

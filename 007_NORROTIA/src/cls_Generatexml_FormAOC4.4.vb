@@ -12,6 +12,8 @@ Partial Public Class cls_Generatexml_FormAOC4
     ''' indentation and unit state do not carry into the next.
     ''' </summary>
     Sub GenerateXml(ByVal PdfPath As String)
+        Dim strScale As String
+        Dim strUnit As String
         ' This method only appends to sbXml and never resets it, so anything the builder already
         ' holds stays ahead of this declaration in the saved text.
         sbXml.Append(("<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & "?>").ToString & Environment.NewLine)

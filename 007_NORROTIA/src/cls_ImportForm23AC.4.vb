@@ -12,6 +12,7 @@ Partial Public Class cls_ImportForm23AC
     ''' carries.
     ''' </summary>
     Private Sub call_171_34(ByVal fType As String)
+        Dim rdataResult As Object
         ' The same instance receives every flag call, every new-record call and the final Insert,
         ' so everything added below reaches that one Insert together.
         Dim clsFT As New W23ACBLL.FinancialTag_BLL

@@ -31,6 +31,8 @@ Partial Public Class frm_BoardMeeting
     ''' To show preview
     ''' </summary>
     Private Sub Preview(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim Br As frm_PanelleftBM
+        Dim Byp As frm_PanelmainBM
         ' When the DataSet or its table is Nothing, Preview returns without any message. Only an
         ' empty table gives the Selectreport warning.
         If fillbrddt IsNot Nothing Then

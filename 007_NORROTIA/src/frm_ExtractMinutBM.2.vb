@@ -80,6 +80,9 @@ Partial Public Class frm_ExtractMinutBM
     ''' the meeting.
     ''' </summary>
     Public Sub Sendoption()
+        Dim EstbID As Object
+        Dim errHand As Object
+        Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         SetFormLayout(Me)
         EstbID = GetEstbID()
         selectID = A.j.re(691780)
@@ -98,6 +101,9 @@ Partial Public Class frm_ExtractMinutBM
     ''' so a smaller ID leaves dsMeet as an empty DataSet.
     ''' </summary>
     Public Sub Sendoption(ByVal Id As Integer)
+        Dim EstbID As Object
+        Dim errHand As Object
+        Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         SetFormLayout(Me)
         EstbID = GetEstbID()
         selectID = Id
@@ -122,6 +128,8 @@ Partial Public Class frm_ExtractMinutBM
     ''' in the same loop, so each display entry stays aligned by index with its key in ItemData.
     ''' </summary>
     Sub GetDirecotList()
+        Dim DirecotrList As Object
+        Dim objBLL As W23ACBLL.DirectorMaster
         objBLL = New W23ACBLL.DirectorMaster()
         DirecotrList = objBLL.GetDirectorList(Session)
         Me.cbo_DOH.Items.Clear()
@@ -162,6 +170,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' skips the insert.
     ''' </summary>
     Private Sub showTemp()
+        Dim errHand As Object
         objWDBLL = New W23ACBLL.WordUtility_BLL
         Dim TempDs As DataSet
         Dim ResultRows() As DataRow
@@ -250,6 +259,8 @@ Partial Public Class frm_ExtractMinutBM
     ''' GetBD_Data only when selectID passes the check.
     ''' </summary>
     Private Sub LoadMeetingDate() Handles btn_LoadMeeting.Click
+        Dim errHand As Object
+        Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         dsMeet = New DataSet
         If selectID > A.j.re(691888) Then 'if Template exist
             objBMW_BLL = New W23ACBLL.BoardMeeting_Word_BLL()

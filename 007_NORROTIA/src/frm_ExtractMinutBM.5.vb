@@ -197,6 +197,8 @@ Partial Public Class frm_ExtractMinutBM
     ''' after both are shown.
     ''' </summary>
     Private Sub cmdCreateD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCreateD.Click
+        Dim docPanelleft As frm_PanelleftBM
+        Dim docPanelmain As frm_PanelmainBM
         If vMasterBDID > CNodeType.ET_MN_SecraT345 Then
             htMNTemplateID = New Hashtable
             Dim Item As ListViewItem

@@ -137,6 +137,8 @@ Partial Public Class frm_FinancialParameters
     ''' previous option and form-type values.
     ''' </summary>
     Sub sendoption(ByVal Frmtype As String)
+        Dim Comptagen As Object
+        Dim strFrmtype As Object
         ' Receives this form instance, so the styling reaches this form only.
         FormStyle.Apply(Me)
         ' Each call overwrites whatever Comptagen held before with the result of

@@ -29,6 +29,8 @@ Partial Public Class frm_Form1A
     ''' filling the static pick lists; it has to run before Chargement, which needs IdForm1A.
     ''' </summary>
     Public Sub Sendoption(ByVal FrmType As String, ByVal Form1A_ID As Integer)
+        Dim Myapp As String
+        Dim strTypeDF As Object
         ' Controls are initialised first so the combo boxes filled below already exist in their
         ' working state.
         WebUtil.InitControls(Me)
@@ -59,6 +61,9 @@ Partial Public Class frm_Form1A
     ''' which key was pressed.
     ''' </summary>
     Private Sub Chargement() Handles Btn_Charger.Click, Txt_Charger.KeyDown
+        Dim FRMWait As frm_wait
+        Dim Lst_CodeComp As ArrayList
+        Dim Lst_Type As ArrayList
         ' DoEvents lets the wait form paint before the blocking calls below hold up the message
         ' loop.
         FRMWait = New frm_wait

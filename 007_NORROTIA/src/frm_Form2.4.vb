@@ -13,6 +13,8 @@ Partial Public Class frm_Form2
     ''' a control on a hidden tab page cannot take focus.
     ''' </summary>
     Private Function aarv() As Boolean
+        Dim m_Total As Double
+        Dim m_Value As Double
         '------------------------------------------------
         If Me.chk_MFSONLN.Checked Then
             ' The order here decides which missing field is reported first. text7 on tab 0 is

@@ -78,6 +78,9 @@ Partial Public Class frm_Form8
     ''' LoadDistrictData must fill ds_Form18District before LoadTownCell can read it.
     ''' </summary>
     Public Sub Sendoption(ByVal FrmType As String, Optional ByVal Form8_ID As Integer = -1)
+        Dim gn_Form8_ID As Object
+        Dim gs_ExciseCode As Object
+        Dim gs_FrmType As Object
 
         NORROTIA.ColorSetting.SetBackColortoForm(Me)
 

@@ -32,6 +32,8 @@ Partial Public Class frm_Form8
     ''' date-order comparisons.
     ''' </summary>
     Private Function VerifierSaisie() As Boolean
+        Dim mDateNum1 As Object
+        Dim mDateNum2 As Object
         ' Fails when Rdb_Assu and Rdb_Prod both have Checked equal to VI, so a form with neither
         ' role in that state passes on to the role-specific checks below.
         If Rdb_Assu.Checked = VI And Rdb_Prod.Checked = VI Then

@@ -122,6 +122,7 @@ Public Class frm_FormGNL2_NewOrUpdate
     ''' after the message.
     ''' </summary>
     Private Sub btn_update_Click()
+        Dim newFormGNL2 As frm_FormGNL2
         'wait window
         xwait = New frm_wait
         Me.Hide()
@@ -158,6 +159,7 @@ Public Class frm_FormGNL2_NewOrUpdate
     ''' Passing 0 as the ID opens the editor for a new record.
     ''' </summary>
     Private Sub btn_AddNew_Click()
+        Dim newFormGNL2 As frm_FormGNL2
         'Openning NEW CALCUL FORMULA
         'wait window
         xwait = New frm_wait

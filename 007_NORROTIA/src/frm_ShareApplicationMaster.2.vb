@@ -69,6 +69,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' here.
     ''' </summary>
     Sub Sendoption(ByVal FrmType As String, ByVal Id As Integer)
+        Dim vflg_ShareAppMas As Integer
+        Dim vpub_FormAction As Object
         DisposetheForm(Me)
         vflg_ShareAppMas = Id
         If vflg_ShareAppMas = Add_Flag Then
@@ -86,6 +88,15 @@ Partial Public Class frm_ShareApplicationMaster
     ''' step of that branch is skipped.
     ''' </summary>
     Private Sub Sendoption(ByVal frm_action As Integer)
+        Dim vflg_FormCallType As Integer
+        Dim vflg_IsAddMode As Boolean
+        Dim vflg_IsReadMode As Boolean
+        Dim vflg_IsUpdateMode As Boolean
+        Dim vflg_KMOM_ITR_Document_Master As Integer
+        Dim vflg_SaveClick As Integer
+        Dim vflg_ShareAppMas As Integer
+        Dim vflg_common_ID As Object
+        Dim vflg_md_Share_ID As Integer
         Try
             Dim tempindex As Integer = 0
             Select Case frm_action
@@ -230,6 +241,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' lv_ApplicantDetails_NT1, so each key in that list reloads all the combos and lists below.
     ''' </summary>
     Private Sub BindGrid() Handles lv_ApplicantDetails_NT1.KeyDown
+        Dim CmpListQutObjcache As Object
 
         Fill_cmb_CategoryIndian()
 
@@ -305,6 +317,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' director list into vDsDirectorMaster and releases the business object again.
     ''' </summary>
     Private Sub fill_DirectorDataSet() Handles lv_ShareTransfer.KeyDown
+        Dim vDsDirectorMaster As DataSet
         If vObjDirectorMaster IsNot Nothing Then
             vObjDirectorMaster = Nothing
         End If
@@ -325,6 +338,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' then sets it to Nothing without reading it.
     ''' </summary>
     Private Sub fill_ShareAllotmentMbp1_DataSet() Handles cmb_Director_Applicant.SelectedIndexChanged
+        Dim vDsShareAllotment_MBP1 As DataSet
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareAllotment_MBP1 IsNot Nothing Then
             vDsShareAllotment_MBP1 = Nothing
@@ -343,6 +358,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads all authorised capital rows into vDsAuthCapital through a short-lived AuthCapital_BLL.
     ''' </summary>
     Private Sub fill_AuthorizeCaptialDataSet()
+        Dim vDsAuthCapital As DataSet
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsAuthCapital IsNot Nothing Then
             vDsAuthCapital = Nothing
@@ -361,6 +378,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads every applicant into vDsApplicantMas.
     ''' </summary>
     Private Sub fill_ApplicantMasDataSet()
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsApplicantMas IsNot Nothing Then
             vDsApplicantMas = Nothing
@@ -379,6 +397,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads every share application master row into vDsShareApp_Master.
     ''' </summary>
     Private Sub fill_ShareAppMasDataSet()
+        Dim vDsShareApp_Master As DataSet
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareApp_Master IsNot Nothing Then
             vDsShareApp_Master = Nothing
@@ -399,6 +419,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' fill_lv_DirectorApplicant_ST shows.
     ''' </summary>
     Private Sub fill_CompanyMasDataSet(ByVal vLocalFlgCompID As Integer)
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsApplicantMas IsNot Nothing Then
             vDsApplicantMas = Nothing
@@ -418,6 +439,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' for one master id.
     ''' </summary>
     Private Sub fill_ShareAppMasDataSet(ByVal vLocalSharesID As Integer)
+        Dim vDsShareApp_Master As DataSet
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareApp_Master IsNot Nothing Then
             vDsShareApp_Master = Nothing
@@ -436,6 +459,8 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads all issued capital rows into vDsIssuedCapital.
     ''' </summary>
     Private Sub fill_IssuedCapitalMasterDataSet()
+        Dim vDsIssuedCapital As DataSet
+        Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsIssuedCapital IsNot Nothing Then
             vDsIssuedCapital = Nothing
@@ -456,6 +481,7 @@ Partial Public Class frm_ShareApplicationMaster
     ''' afterwards.
     ''' </summary>
     Private Sub fill_tree_NRI_masterData()
+        Dim vDsxmlstructure As Object
 
         vObjXmlStructureMap_BLL = New XmlStructureMas_BLL
         vDsxmlstructure = vObjXmlStructureMap_BLL.GetData_Form18_District

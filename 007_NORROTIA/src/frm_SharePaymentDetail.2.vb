@@ -89,6 +89,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' it in the same branch.
     ''' </summary>
     Private Sub Get_Form_Data(ByVal FunctionReq As Integer)
+        Dim gint_Allotment_id As Integer
         Try
             Select Case FunctionReq
                 Case clsMbp1Shareholder.enmAction.Add
@@ -173,6 +174,9 @@ Partial Public Class frm_SharePaymentDetail
     ''' voucher is selected, and any failure propagates to them.
     ''' </summary>
     Private Sub cmb_voucherNoSelectedIndexChanged()
+        Dim gdtGetPaghanDetail As Object
+        Dim oErrorHandler As Object
+        Dim objShareAllotment_MBP1_BLL As ShareAllotment_MBP1_BLL
         oErrorHandler = BrasatiaException.BrasatiaException.getNewObject()
         objShareAllotment_MBP1_BLL = New ShareAllotment_MBP1_BLL()
         gdtGetPaghanDetail = objShareAllotment_MBP1_BLL.NewGetDataListPaymentDetail(Ahh_ResolutionDate, CInt(cmbVoucherNo.ItemData(cmbVoucherNo.SelectedIndex)))
@@ -186,6 +190,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' lblTotalAmount and empties dicTrustAmount.
     ''' </summary>
     Private Sub SetUpdateModeControls()
+        Dim int_ActionReq As Object
         Try
             lblTotalAmount.Text = ""
             ' Update mode selects the dividend option and locks GroupBox1 and GroupBox4, so the

@@ -13,6 +13,25 @@ Partial Public Module modEnums
         Topic = 1
         SubTopic = 2
         FootNote = 3
+        FOLDER = 4
+        DOCUMENT = 5
+        FORM = 6
+        TITLE = 7
+        Node = 8
+        NodeMasterData = 9
+        TemplateName = 10
+        TagName = 11
+        ChunksName = 12
+        ResolutionName = 13
+        ResolutionMaster = 14
+        DocumentName = 15
+        MeetingHeader = 16
+        BoardMeetingItem = 17
+        Casting = 18
+        Tempate_Node_Data = 19
+        Tempate_Node_Data_resaddres = 20
+        Tempate_Node_IsDescription = 21
+        Tempate_Node_IsDescriptionresaddres = 22
     End Enum
 
     Public Enum frmEditMode

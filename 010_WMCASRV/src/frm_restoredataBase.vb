@@ -183,7 +183,7 @@ Public Class frm_restoredataBase
             Else
                 Dim directoryInfo As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & CURRENT_PATH)
             End If
-            Dim directoryInfo2 As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & TEMP_DATA_BACKUP)
+            Dim directoryInfo2 As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(System.Windows.Forms.Application.StartupPath & TEMP_DATA_BACKUP))
 
             '#################################################
             '#  Copy File  to AP Path 

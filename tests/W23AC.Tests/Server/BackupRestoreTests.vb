@@ -69,6 +69,9 @@ Namespace Server
                 W23ACDALC.DatabaseSetup.DBPath = oldDb
                 Try
                     Directory.Delete(work, True)
+                    ' What the restore screen unpacked beside the program.
+                    Directory.Delete(Path.Combine(Application.StartupPath, "backup"), True)
+                    File.Delete(Path.Combine(Application.StartupPath, "Backup.cda"))
                 Catch
                 End Try
             End Try

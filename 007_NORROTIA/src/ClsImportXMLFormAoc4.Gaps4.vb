@@ -1,0 +1,188 @@
+' Members that the pieces of ClsImportXMLFormAoc4 use and no piece declares, written from their callers.
+Partial Class ClsImportXMLFormAoc4
+    Friend Function _getCode3Icewil(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub aabr()
+    End Sub
+    Friend Function aabs(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function aabt(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function aayy(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function aazb(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Public Function castDecimalIcewil(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function CharKlart(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As Object
+        Return Nothing
+    End Function
+    Friend Function CheckSingleQuote(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend NotInheritable Class CompanyLimitedByGuareeComCat
+        Public Const ToLower As String = ""
+    End Class
+    Friend NotInheritable Class Configurations
+        Public Const machineName As String = ""
+    End Class
+    Friend NotInheritable Class ConstantData
+        Public Const MCAEnableVal As String = ""
+    End Class
+    Friend Function ConValToYesNoVal(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend convalyesNo As Object
+    Friend Function CopyRocFile(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class FeildNames
+        Public Const Code As String = "Code"
+        Public Const DataFormat As String = "DataFormat"
+        Public Const DespName As String = "DespName"
+        Public Const ElementName As String = "ElementName"
+        Public Const MenuId As String = "MenuId"
+        Public Const MenuTagName As String = "MenuTagName"
+        Public Const NCYear As String = "NCYear"
+        Public Const RecordId As String = "RecordId"
+    End Class
+    Friend Sub Funauditor_INFO()
+    End Sub
+    Friend Sub FunBalancesheet()
+    End Sub
+    Friend Sub FunBALSHID()
+    End Sub
+    Friend Function funcCompId(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub funcContext_Insert_Balsheet()
+    End Sub
+    Friend Sub funcContext_Insert_CoverPage()
+    End Sub
+    Friend Sub funcTableDataInsert(ByVal arg1 As Object)
+    End Sub
+    Friend Sub funEnd()
+    End Sub
+    Friend Function fungetValueFrmXml(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub FunLoadMasterData()
+    End Sub
+    Friend Sub funOtherinfo()
+    End Sub
+    Friend Sub funPocketFrom()
+    End Sub
+    Friend Sub funregisterFrom()
+    End Sub
+    Friend Sub funSE()
+    End Sub
+    Friend Sub funStandalones()
+    End Sub
+    Friend Function FunValidateImport(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Friend Sub FunWrite_AuditResult()
+    End Sub
+    Friend Sub FunwriteGen()
+    End Sub
+    Friend Sub FunXBRL()
+    End Sub
+    Friend NotInheritable Class GeneralConstantData
+        Public Const Company As String = ""
+        Public Const ConNcYearData As String = ""
+        Public Const FullYearVal As String = ""
+        Public Const Fy2019_Cal As String = ""
+        Public Const Fy2019_V As String = ""
+        Public Const HalfyearVal As String = ""
+        Public Const LLP As String = ""
+        Public Const NoDefaultVal As String = ""
+        Public Const StatePCLtdbySharesval As String = ""
+        Public Const StatePCLtdval As String = ""
+        Public Const StatePCUnLtdval As String = ""
+        Public Const SubcatCompval1 As String = ""
+        Public Const SubcatCompval2 As String = ""
+        Public Const SubcatCompval3 As String = ""
+        Public Const SubcatCompval4 As String = ""
+        Public Const SubcatCompval5 As String = ""
+        Public Const compClass1 As String = ""
+        Public Const compClass2 As String = ""
+        Public Const compClass3 As String = ""
+    End Class
+    Friend Function GetContentByTagName(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetStateByCode(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetStateId(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function getValue(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Const GlobalErrorHeading As String = ""
+    Friend GlobalFinancialYear As Object
+    Friend GlobalTmpCompId As Object
+    Friend NotInheritable Class GovtCompanyCat
+        Public Const ToLower As String = ""
+    End Class
+    Friend IndiaId As Object
+    Friend IndianCompany As Object
+    Friend NotInheritable Class LimitedComCat
+        Public Const ToLower As String = ""
+    End Class
+    Friend NotInheritable Class NonGovtAssociateCat
+        Public Const ToLower As String = ""
+    End Class
+    Friend Const NonGovtCompanyCat As String = ""
+    Friend NotInheritable Class NonGovtSubsidaiaryCat
+        Public Const ToLower As String = ""
+    End Class
+    Friend OutsideIndiaStateId As Object
+    Friend Const RegClosedCmp As String = ""
+    Friend Const RegOpenCmp As String = ""
+    Friend Function ReplaceCharIllegalXML(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class Subsidiarycat
+        Public Const ToLower As String = ""
+    End Class
+    Friend Const Tag_Sec_Director_DIN_1 As String = ""
+    Friend Const Tag_Sec_Director_DinPan_1 As String = ""
+    Friend Const Tag_Sec_Director_DirectorName As String = ""
+    Friend Const Tag_Sec_Director_Signing_Date As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_Address_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_CIN_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_FCRA_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_Name_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_PAN_1 As String = ""
+    Friend Const Tag_Sec_DirectorPartOfOtherCompany_ROC_1 As String = ""
+    Friend Tag_Sec_DirectorPartOfOtherCompany_totalNums_1 As Object
+    Friend Const Tag_Sec_FillDetails_DIN_1 As String = ""
+    Friend Const Tag_Sec_FillDetails_Name_1 As String = ""
+    Friend Const Tag_Sec_FillDetails_Pan_1 As String = ""
+    Friend Const Tag_Sec_FillDetails_Signing_Date As String = ""
+    Friend NotInheritable Class TagNames
+        Public Const CINNumber As String = "CINNumber"
+        Public Const CompanyixbrlId As String = "CompanyixbrlId"
+        Public Const CurrentFY As String = "CurrentFY"
+        Public Const EmailAddrregOff As String = "EmailAddrregOff"
+        Public Const ListedStatus As String = "ListedStatus"
+        Public Const NumberOfSubsidariesCmp As String = "NumberOfSubsidariesCmp"
+    End Class
+    Friend NotInheritable Class TblNames
+        Public Const EkapapTmpField As String = "EkapapTmpField"
+        Public Const Form18Roc As String = "Form18Roc"
+        Public Const LinkMasterAOC4 As String = "LinkMasterAOC4"
+    End Class
+    Friend NotInheritable Class UnlimitedComCat
+        Public Const ToLower As String = ""
+    End Class
+End Class

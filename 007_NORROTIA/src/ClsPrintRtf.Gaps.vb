@@ -1,0 +1,36 @@
+' Members that the pieces of ClsPrintRtf use and no piece declares, written from their callers.
+Partial Class ClsPrintRtf
+    Friend Const BookMark_Pretext As String = ""
+    Friend Const CADD1 As String = ""
+    Friend Const cADT1D As String = ""
+    Friend Const cCmpMas As String = ""
+    Friend Const cForm18_Roc As String = ""
+    Friend CmpAddress_Pretext As Object
+    Friend dbnameno As Object
+    Friend Function GetWorkingPeriod() As Object
+        Return Nothing
+    End Function
+    Friend Function GetYearNo() As Object
+        Return Nothing
+    End Function
+    Friend Function JoinAddress(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class modReadRtf
+        Public Shared Function CopyRtf(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Wgetcell(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Wmid(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Wsetcell(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend str_GenMsgTitle As Object
+    Friend Const Sup_17_Director_Pretext As String = ""
+    Friend wqstr_CmpName As Object
+End Class

@@ -1,0 +1,16 @@
+' Members that the pieces of ClsSh3 use and no piece declares, written from their callers.
+Partial Class ClsSh3
+    Friend NotInheritable Class DateType
+        Public Const FirstQuarter As String = ""
+        Public Const FourthQuarter As String = ""
+    End Class
+    Friend Function GetReportHeader() As Object
+        Return Nothing
+    End Function
+    Friend Function ListFieldInNode(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Const msgcaption As String = ""
+    Friend Sub ReplaceBookmark(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
+    End Sub
+End Class

@@ -1,0 +1,19 @@
+' Members that the pieces of Clsloan use and no piece declares, written from their callers.
+Partial Class Clsloan
+    Friend Sub setnodetext(ParamArray args() As Object)
+    End Sub
+    Friend Sub assignbookmarkvalue_part1(ParamArray args() As Object)
+    End Sub
+    Friend compid As Object
+    Friend Function unload(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend listitemtext As Object
+    Friend Function companyaddress(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub unloadheader(ParamArray args() As Object)
+    End Sub
+    Friend Sub unloadtree(ParamArray args() As Object)
+    End Sub
+End Class

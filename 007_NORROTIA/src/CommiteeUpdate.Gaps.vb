@@ -1,0 +1,22 @@
+' Members that the pieces of CommiteeUpdate use and no piece declares, written from their callers.
+Partial Class CommiteeUpdate
+    Friend pCommiteeMasterUp As Frm_CommiteeMaster
+    Friend sCommiteeMaster As Object
+    Friend NotInheritable Class CommiteeTable
+        Public Shared NAME As Object
+        Public Shared COMMITEE As Object
+        Public Shared COMMITEEMASTER_ID As Object
+    End Class
+    Friend CommiteeUpdateNodeName As Object
+    Friend MDIparent1 As Object
+    Friend DeleteCommitee As Object
+    Friend DeleteCommiteeSuccess As Object
+    Friend DeleteFailMessage As Object
+    Friend NotInheritable Class RegistrationCommn
+        Public Shared Function GetChamberID(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend CommiteesTreeNodeName As Object
+    Friend MessageSelection As Object
+End Class

@@ -1,0 +1,78 @@
+' Members that the pieces of DirectorMasterAddidtionldetails use and no piece declares, written from their callers.
+Partial Class DirectorMasterAddidtionldetails
+    Friend NotInheritable Class LayoutValues
+        Public Shared Function IntAt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function DoubleAt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function SingleAt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class LayoutTexts
+        Public Shared Function TextAt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class objEncrypDecrypt
+        Public Shared Function DecrytWord(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend Function CStrN(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NotInheritable Class dobj
+        Public Shared Function getcountrycode(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function getdialcode(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class gstru_AppInfo
+        Public Shared AppName As Object
+        Public Shared ISDEMO_INTERNAL As Object
+        Public Shared CompanyName As Object
+    End Class
+    Friend odv As Object
+    Friend NotInheritable Class objsession
+        Public Shared CompanyUID As Object
+        Public Shared MessageCaption As Object
+    End Class
+    Friend odt As Object
+    Friend odr As Object
+    Friend NotInheritable Class chkWether
+        Public Shared Checked As Object
+    End Class
+    Friend NotInheritable Class chkUnable
+        Public Shared Checked As Object
+    End Class
+    Friend vMsgTitle As Object
+    Friend NotInheritable Class clsGlobalVariables
+        Public Shared L_strServerName As Object
+    End Class
+    Friend ods As Object
+    Friend Function Validvarid(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub FillStates(ParamArray args() As Object)
+    End Sub
+    Friend Sub cls_disabled(ParamArray args() As Object)
+    End Sub
+    Friend Sub filllstadres(ParamArray args() As Object)
+    End Sub
+    Friend Sub cls_filllstdetail(ParamArray args() As Object)
+    End Sub
+    Friend Sub AddlandDetail(ParamArray args() As Object)
+    End Sub
+    Friend vttpincode As Object
+    Friend vblnDemo As Object
+    Friend vCompanyName As Object
+    Friend vUId As Object
+    Friend Sub SaveGeneratedXml(ParamArray args() As Object)
+    End Sub
+    Friend odz As Object
+End Class

@@ -1,0 +1,106 @@
+' Members that the pieces of FormADT_1 use and no piece declares, written from their callers.
+Partial Class FormADT_1
+    Friend sys_GetNameProgram As Object
+    Friend Function tb_getTextSql(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NotInheritable Class SysMsg
+        Public Shared AdaugatCuSucc As Object
+        Public Shared TrebuieBifatBifa As Object
+        Public Shared TrebuieSaFieDoiAnLuniDate As Object
+        Public Shared AtentioneAiIncludActivitate As Object
+        Public Shared TrebuieSaFieNrIntre As Object
+        Public Shared AtentoneNuAiIndPersPerPerioadaSele As Object
+        Public Shared NuSePermiteAdugareaAicMaiMultDeo As Object
+        Public Shared TrebuieCheckatBitulDe4 As Object
+        Public Shared TrebuieCheckatBitulDo0 As Object
+        Public Shared TrebuieBifatBifaSiPaAic As Object
+        Public Shared CampObligatoriuCNPAdminis As Object
+        Public Shared TrebuieCNPDe13 As Object
+        Public Shared CampObligatoriuNrDerTel As Object
+        Public Shared TrebuieCompletatCampulNotificarilor As Object
+        Public Shared TrebuieCheckatBitulMiesureleP As Object
+        Public Shared TrebuieCompletataOptiun As Object
+    End Class
+    Friend Sub GetFormADT_1Data(ParamArray args() As Object)
+    End Sub
+    Friend Sub GetFormADT_1Rdo(ParamArray args() As Object)
+    End Sub
+    Friend NotInheritable Class resstring_alert
+        Public Shared msg_grid_ira As Object
+        Public Shared deleteconfirm As Object
+        Public Shared msg_AllControl_To_Blank As Object
+        Public Shared recordsuccessfully_deleted As Object
+    End Class
+    Friend Function SendOption(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend msg_heading As Object
+    Friend lbl24 As Object
+    Friend rdobx23ba As Object
+    Friend lbl26 As Object
+    Friend rdobx25ba As Object
+    Friend lbl28 As Object
+    Friend txtbox27b As Object
+    Friend lbl30 As Object
+    Friend rdobx29ba As Object
+    Friend lbl32 As Object
+    Friend dtp31 As Object
+    Friend lbl34 As Object
+    Friend txtbox33 As Object
+    Friend lbl36 As Object
+    Friend rdobx35ba As Object
+    Friend lbl38 As Object
+    Friend txtbox37b As Object
+    Friend lbl40 As Object
+    Friend rdobx39ba As Object
+    Friend lbl42 As Object
+    Friend txtbox41b As Object
+    Friend lbl44 As Object
+    Friend txtbox43b As Object
+    Friend lbl46 As Object
+    Friend txtbox45b As Object
+    Friend lbl48 As Object
+    Friend txtbox47 As Object
+    Friend lbl50 As Object
+    Friend txtbox49b As Object
+    Friend lbl52 As Object
+    Friend sys_GetLongYear As Object
+    Friend Function GetDecodeValue(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend rdobx23bb As Object
+    Friend rdobx25bb As Object
+    Friend rdobx29bb As Object
+    Friend rdobx35bb As Object
+    Friend Sub GetFormADT_1Amt(ParamArray args() As Object)
+    End Sub
+    Friend Sub adt1_ClControls(ParamArray args() As Object)
+    End Sub
+    Friend Sub adt1_IncLoaderCombo(ParamArray args() As Object)
+    End Sub
+    Friend Sub adt1_InMemori(ParamArray args() As Object)
+    End Sub
+    Friend sys_GetId As Object
+    Friend Sub adt1_Incaltec(ParamArray args() As Object)
+    End Sub
+    Friend Sub adt1_IncLoader(ParamArray args() As Object)
+    End Sub
+    Friend istestautomation As Object
+    Friend NotInheritable Class constcls
+        Public Shared auditadt_subid As Object
+    End Class
+    Friend NotInheritable Class CLS1
+        Public Shared Function ClearControl(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class DBConnect
+        Public Shared Function ExecuteNonQueries(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class Stored_Procedures
+        Public Shared Usp_auditor_letterver As Object
+    End Class
+End Class

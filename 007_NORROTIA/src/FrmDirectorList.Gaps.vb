@@ -1,0 +1,13 @@
+' Members that the pieces of FrmDirectorList use and no piece declares, written from their callers.
+Partial Class FrmDirectorList
+    Friend strMsgTitle As Object
+    Friend strCorNo As Object
+    Friend NotInheritable Class FrmOBOmaster
+        Public Shared Function GetDirecotList(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend Function GetDistrictCode(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+End Class

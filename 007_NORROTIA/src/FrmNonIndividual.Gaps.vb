@@ -1,0 +1,80 @@
+' Members that the pieces of FrmNonIndividual use and no piece declares, written from their callers.
+Partial Class FrmNonIndividual
+    Friend NotInheritable Class StoredProcedure
+        Public Shared Subscriber As Object
+        Public Shared regoffice As Object
+        Public Shared AuthorisedPersonAdd As Object
+    End Class
+    Friend NotInheritable Class StoredProcedureDBColumns
+        Public Shared id As Object
+        Public Shared Amount As Object
+    End Class
+    Friend NotInheritable Class UIUtility
+        Public Shared Function FillQualification(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function FillState(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function FillCountry(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class WebCommon
+        Public Shared SubscriberID As Object
+        Public Shared appName As Object
+    End Class
+    Friend Function RegisterState(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend MessageSystem As Object
+    Friend Sub ClearControls(ParamArray args() As Object)
+    End Sub
+    Friend NotInheritable Class GeneralMaster
+        Public Shared Function getCountryName(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function getStateName(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend Sub CleanNonsubcreate(ParamArray args() As Object)
+    End Sub
+    Friend Sub Texfieldenabled(ParamArray args() As Object)
+    End Sub
+    Friend NotInheritable Class MessageBoxDetails
+        Public Shared SaveMsg As Object
+    End Class
+    Friend Sub OnclickEventCode(ParamArray args() As Object)
+    End Sub
+    Friend Function convertbyte(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Function nationality(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Function OccupationType(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Function Qualification(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub NonIndUpdate(ParamArray args() As Object)
+    End Sub
+    Friend NotInheritable Class objvariables
+        Public Shared AppMode As Object
+    End Class
+    Friend Sub FillSubgrid(ParamArray args() As Object)
+    End Sub
+    Friend Sub FillCmp(ParamArray args() As Object)
+    End Sub
+    Friend Sub UIGetSubscribers(ParamArray args() As Object)
+    End Sub
+    Friend NotInheritable Class clsComm
+        Public Shared Function IsValidNumber(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend Sub OfficeNoCheck(ParamArray args() As Object)
+    End Sub
+End Class

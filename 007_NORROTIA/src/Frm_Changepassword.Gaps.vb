@@ -1,0 +1,9 @@
+' Members that the pieces of Frm_Changepassword use and no piece declares, written from their callers.
+Partial Class Frm_Changepassword
+    Friend NotInheritable Class Program
+        Public Shared glbmsg As Object
+    End Class
+    Friend Sub admin_Pwd(ParamArray args() As Object)
+    End Sub
+    Friend Pwd As Object
+End Class

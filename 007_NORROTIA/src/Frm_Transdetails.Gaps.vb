@@ -1,0 +1,116 @@
+' Members that the pieces of Frm_Transdetails use and no piece declares, written from their callers.
+Partial Class Frm_Transdetails
+    Friend Sub ApplyCultureSettings(ByVal arg1 As Object)
+    End Sub
+    Friend NotInheritable Class BaseCls
+        Public Const GlobalValue As String = ""
+    End Class
+    Friend Sub ClearFields()
+    End Sub
+    Friend Sub cmb_load_checkpdetails()
+    End Sub
+    Friend CONST As Object
+    Friend NotInheritable Class ConstSET
+        Public Const Allotid As String = ""
+        Public Const Appid As String = ""
+        Public Const CertNo As String = ""
+        Public Const CetyNo As String = ""
+        Public Const ChangedDate As String = ""
+        Public Const Datetransfrm As String = ""
+        Public Const DisNoclTo As String = ""
+        Public Const DistNoFrm As String = ""
+        Public Const Distinclfrm As String = ""
+        Public Const DistnoTo As String = ""
+        Public Const DtofTransfrm As String = ""
+        Public Const IncId As String = ""
+        Public Const MemberType As String = ""
+        Public Const ModeCode1 As String = ""
+        Public Const ModeCode2 As String = ""
+        Public Const ModeCode3 As String = ""
+        Public Const ModeName1 As String = ""
+        Public Const ModeName2 As String = ""
+        Public Const ModeName3 As String = ""
+        Public Const Modeoftransfr As String = ""
+        Public Const Noofsharehled As String = ""
+        Public Const Noofshre As String = ""
+        Public Const Nooftrasnshareheld As String = ""
+        Public Const NullDefault As String = ""
+        Public Const NullDefault1 As String = ""
+        Public Const NullDefault2 As String = ""
+        Public Const TblAllot As String = ""
+        Public Const TramsofrCate As String = ""
+        Public Const TransMode As String = ""
+        Public Const TransType As String = ""
+        Public Const TransfrMem As String = ""
+        Public Const Valueheld As String = ""
+        Public Const datestring As String = ""
+        Public Const reasonF As String = ""
+        Public Const reasonT As String = ""
+        Public Const suresave As String = ""
+    End Class
+    Friend Sub display_trans(ByVal arg1 As Object)
+    End Sub
+    Friend ds_FrmTObid As DataSet
+    Friend ds_sharettable As Object
+    Friend Function get_desc(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Function getAllotid(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Function getappid(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Function GetShareLedgerFolio(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub im_upd_first()
+    End Sub
+    Friend Sub im_upd_second()
+    End Sub
+    Friend NotInheritable Class LangMsg
+        Public Const CompanyName As String = ""
+        Public Const LoginUser As String = ""
+    End Class
+    Friend lngcmpcd As Object
+    Friend NotInheritable Class Mykeys
+        Public Const actual_rounding As String = ""
+        Public Const and_memberid As String = ""
+        Public Const and_min_rn As String = ""
+        Public Const and_reportid As String = ""
+        Public Const and_tempid As String = ""
+        Public Const denominator As String = ""
+        Public Const enddate As String = ""
+        Public Const lineitem1 As String = ""
+        Public Const memberid1 As String = ""
+        Public Const memberid2 As String = ""
+        Public Const memberid_eq As String = ""
+        Public Const min_rn As String = ""
+        Public Const min_tid As String = ""
+        Public Const nb As String = ""
+        Public Const numerator As String = ""
+        Public Const ptid As String = ""
+        Public Const reps_data As String = ""
+        Public Const source_amount As String = ""
+        Public Const startdate As String = ""
+        Public Const statuscode As String = ""
+        Public Const str1 As String = ""
+        Public Const str2 As String = ""
+        Public Const str3 As String = ""
+        Public Const tempid As String = ""
+        Public Const tidass As String = ""
+        Public Const xbrl_amount As String = ""
+        Public Const xbrl_amount1 As String = ""
+        Public Const xbrl_operator As String = ""
+        Public Const xbrl_relationship As String = ""
+        Public Const xbrl_tag As String = ""
+        Public Const xbrl_tagid As String = ""
+        Public Const xbrl_templates As String = ""
+        Public Const xbrl_values As String = ""
+    End Class
+    Friend Sub refreshlist(ByVal arg1 As Object)
+    End Sub
+    Friend Function ReplaceQuotes(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,70 @@
+' Members that the pieces of Frm_Word use and no piece declares, written from their callers.
+Partial Class Frm_Word
+    Friend Function dbgetNURLEditControl(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NotInheritable Class DocumentContainer1
+        Public Shared document As Object
+        Public Shared Function OnResize(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function CloseControl(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class gSF
+        Public Shared FormAudtComments As Object
+        Public Shared MainForm As Object
+    End Class
+    Friend Function ClearTagHtml(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NotInheritable Class HTMLEditorControl1
+        Public Shared BodyHtml As Object
+        Public Shared Function Focus(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared _factoryBtnPaste As Object
+    End Class
+    Friend NotInheritable Class DBa
+        Public Shared Function GetCurrentYear(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Connstr As Object
+        Public Shared MsgCaption As Object
+    End Class
+    Friend NotInheritable Class CmdType
+        Public Shared TrxId As Object
+    End Class
+    Friend Sub SetNodeStyle(ParamArray args() As Object)
+    End Sub
+    Friend Function fxCleanHtml(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub Close1(sender As Object, e As EventArgs)
+    End Sub
+    Friend xrow As AdvancedDataGridView.TreeGridNode
+    Friend Sub Fill_Data(ParamArray args() As Object)
+    End Sub
+    Friend Function ReplaceEntitiesInHtml(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub btn_save_Click(ParamArray args() As Object)
+    End Sub
+    Friend Function dbReplaceQuote(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub UpdateDataFromWord(ParamArray args() As Object)
+    End Sub
+    Friend Sub uniniTagging(ParamArray args() As Object)
+    End Sub
+    Friend Sub ClearDataRows(ParamArray args() As Object)
+    End Sub
+    Friend Sub dbUpdateAccountValue(ParamArray args() As Object)
+    End Sub
+    Friend Function fxFileToByte(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub CloseControl(ParamArray args() As Object)
+    End Sub
+End Class

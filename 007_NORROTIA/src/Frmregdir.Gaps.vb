@@ -1,0 +1,34 @@
+' Members that the pieces of Frmregdir use and no piece declares, written from their callers.
+Partial Class Frmregdir
+    Friend NotInheritable Class DCAPORTAL
+        Public Shared Function Callintellisign(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Const Cls_DcaPortalentityAry As String = ""
+        Public Shared Function DCAPortalData(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function SetDCADetails(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Const htmldoc As String = ""
+    End Class
+    Friend NotInheritable Class GeneralFunctions
+        Public Const GETFlageVal As String = ""
+        Public Const GetCin As String = ""
+    End Class
+    Friend NotInheritable Class ReadData
+        Public Shared Function gSingle(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function gdecimalVal(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function givalue(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function gstring(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+End Class

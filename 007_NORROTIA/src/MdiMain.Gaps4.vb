@@ -1,0 +1,93 @@
+' Members that the pieces of MdiMain use and no piece declares, written from their callers.
+Partial Class MdiMain
+    Friend Const AuditorCompAddress As String = ""
+    Friend bln_IsCombo As Object
+    Friend bln_IsNetWork As Object
+    Friend Const CAPTION As String = ""
+    Friend Function CheckForFinacialYearAvilable(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Public Sub CheckForUpdate()
+    End Sub
+    Public Function ChkValue(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Friend ComID As Object
+    Friend NotInheritable Class Common_BoardMeetingConst
+        Public Const sharebMasterBmaster As String = ""
+        Public Const sharebmaster As String = ""
+    End Class
+    Friend COYID As Object
+    Friend csDisabled As Object
+    Friend csEnabled As Object
+    Friend csEnabledA As Object
+    Friend csGenerateXml As Object
+    Friend Function ENVSChkValidate() As Object
+        Return Nothing
+    End Function
+    Friend FirstCall As Object
+    Friend WithEvents gbln63A As New GroupBox
+    Friend WithEvents gbln63AWOCBooks As New GroupBox
+    Friend WithEvents gblnDemoVersion As New GroupBox
+    Friend WithEvents gblnNo As New GroupBox
+    Friend WithEvents gblnOnlyForSMCDemo As New GroupBox
+    Friend WithEvents gblnYes As New GroupBox
+    Friend Const gEntityNumber As String = ""
+    Friend GetassType As Object
+    Friend GetBizsno As Object
+    Friend Function GetCompCount() As String
+        Return ""
+    End Function
+    Friend Const gFinWiseNo As String = ""
+    Friend Sub Gform3B(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
+    End Sub
+    Friend gstrAppHelpFiles As Object
+    Friend Const gstrAppSignActase As String = ""
+    Friend Const gstrAppVerion As String = ""
+    Friend gstrCurYear As Object
+    Friend Const gstrSoftwareName As String = ""
+    Friend Function IsInternetAvailable() As Boolean
+        Return False
+    End Function
+    Friend Function IsUpdateAvailable() As Boolean
+        Return False
+    End Function
+    Friend Sub LoadCompanySettings()
+    End Sub
+    Friend One As Object
+    Friend OneOption As Object
+    Friend Sub php()
+    End Sub
+    Friend Sub phq()
+    End Sub
+    Friend NotInheritable Class pmAuthorised
+        Public Const DropDownButtonPressed As String = ""
+    End Class
+    Friend Sub PrintToCrystalReport()
+    End Sub
+    Friend ReadURL As Object
+    Friend Const rstrAdddesigmaster As String = ""
+    Friend Const rstrAddFirmDetail As String = ""
+    Friend Const rstrAddFirmDetailMap As String = ""
+    Friend Const rstrCheckSubComp As String = ""
+    Friend strBELocation As Object
+    Friend Const strMaxServerPath As String = ""
+    Friend WithEvents table_transfer As New TabPage
+    Friend Const tbldesigMaster As String = ""
+    Friend Const tblFirmMaster As String = ""
+    Friend Two As Object
+    Friend NotInheritable Class W23AC_CommonConst
+        Public Const TaggingLogtoXbrlPath As String = ""
+        Public Const TaggingPath As String = ""
+        Public Const appformNew As String = ""
+    End Class
+    Friend Const wBizsno As String = ""
+    Friend NotInheritable Class WebUtil_23ACCs
+        Public Const COYID As String = ""
+        Public Const IsLoadRec_GL9_And_GL3 As String = ""
+    End Class
+    Friend Sub WriteLog(ByVal arg1 As Object)
+    End Sub
+    Friend Zero As Object
+    Friend ZeroInt As Object
+End Class

@@ -1,0 +1,43 @@
+' Members that the pieces of Mdimain use and no piece declares, written from their callers.
+Partial Class Mdimain
+    Friend NotInheritable Class DeploydetailsClass
+        Public Shared EntityNumber As Object
+        Public Shared Financial_year As Object
+        Public Shared AppName As Object
+        Public Shared Migracheck As Object
+        Public Shared UnitTestFlag As Object
+        Public Shared TelecomSector As Object
+    End Class
+    Friend Sub Openfrmdeclaration(ParamArray args() As Object)
+    End Sub
+    Friend Sub Openform3(ParamArray args() As Object)
+    End Sub
+    Friend Sub OPenshareholdingLtm(ParamArray args() As Object)
+    End Sub
+    Friend Sub Openform2(ParamArray args() As Object)
+    End Sub
+    Friend Sub OpenCompanyauditorform(ParamArray args() As Object)
+    End Sub
+    Friend Sub OpenOtherForm(ParamArray args() As Object)
+    End Sub
+    Friend Function CInt_RevStrCheck(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NotInheritable Class MigraDate
+        Public Shared No As Object
+    End Class
+    Friend Sub Openbalancesheetform(ParamArray args() As Object)
+    End Sub
+    Friend Sub Openbeneficialowner(ParamArray args() As Object)
+    End Sub
+    Friend Sub OpenFormAchievedetails(ParamArray args() As Object)
+    End Sub
+    Friend Sub OpenFormAchievedetailsNew(ParamArray args() As Object)
+    End Sub
+    Friend Function CStr_RevStrCheck(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Function StrCheck(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+End Class

@@ -1,0 +1,115 @@
+' Members that the pieces of RegisterMBP_4 use and no piece declares, written from their callers.
+Partial Class RegisterMBP_4
+    Friend NotInheritable Class GridCol1
+        Public Shared SalesReturns As Object
+        Public Shared Sales As Object
+        Public Shared Arrivals As Object
+        Public Shared RakiLevel As Object
+        Public Shared CloseS As Object
+        Public Shared OpenS As Object
+        Public Shared Purchases As Object
+        Public Shared ReturnsS As Object
+    End Class
+    Friend d_OrReg As Object
+    Friend d_Issue As Object
+    Friend d_Trans As Object
+    Friend cs_ErrorMsgTitle As Object
+    Friend NotInheritable Class GridCol5
+        Public Shared StockDate As Object
+        Public Shared TxtQty As Object
+    End Class
+    Friend uaj As System.ComponentModel.Container
+    Friend NotInheritable Class GridCol4
+        Public Shared ExpiryDate As Object
+    End Class
+    Friend NotInheritable Class GridCol2
+        Public Shared NameOfProduct As Object
+        Public Shared QtySold As Object
+    End Class
+    Friend msg As Object
+    Friend Function GetXMsg(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend txtexpend As Object
+    Friend txtreceipt As Object
+    Friend txtprojexpend As Object
+    Friend txtprojgrntuse As Object
+    Friend P_User_info As Object
+    Friend Sub Load_Images(ParamArray args() As Object)
+    End Sub
+    Friend Sub Getdata_ActionReport(ParamArray args() As Object)
+    End Sub
+    Friend P_Objsystem As Object
+    Friend strSign1 As Object
+    Friend strhSign As Object
+    Friend strSign2 As Object
+    Friend strNoSign As Object
+    Friend strSign3 As Object
+    Friend strNoSign3 As Object
+    Friend txtpartcpant As Object
+    Friend txtpartcpanteligible As Object
+    Friend LoadId As Object
+    Friend amtapp As Object
+    Friend amtgrntrecdash As Object
+    Friend amtprojend As Object
+    Friend amtprojgrntuse As Object
+    Friend Sub DeleteFromDB(ParamArray args() As Object)
+    End Sub
+    Friend Sub SaveimageDB(ParamArray args() As Object)
+    End Sub
+    Friend Function GetXMLLanguageDescription(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub LoadData4c(ParamArray args() As Object)
+    End Sub
+    Friend d_OrReg_DataNo As Object
+    Friend d_OrReg_DataTag As Object
+    Friend d_Issue_DataNo As Object
+    Friend d_Issue_DataTag As Object
+    Friend d_Trans_DataNo As Object
+    Friend d_Trans_DataTag As Object
+    Friend d_No As Object
+    Friend d_No_2 As Object
+    Friend cs_NoFromDateErrMsg As Object
+    Friend cs_NoToDateErrMsg As Object
+    Friend cs_DatePeriodErrMsg As Object
+    Friend Function Check_ValidateMBP3(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Sub CloseForm(ParamArray args() As Object)
+    End Sub
+    Friend Sub FindData(ParamArray args() As Object)
+    End Sub
+    Friend cs_ConfirmDel As Object
+    Friend d_Pk As Object
+    Friend NotInheritable Class UserCookieCS
+        Public Shared SubScrId As Object
+    End Class
+    Friend Sub SearchData(ParamArray args() As Object)
+    End Sub
+    Friend Sub MoveDown(ParamArray args() As Object)
+    End Sub
+    Friend CS_delCompleteSuccess As Object
+    Friend cs_delcomplete As Object
+    Friend cs_confirmAddRowEnd As Object
+    Friend cs_confirmAddRow As Object
+    Friend Function UtiString(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend Listindex As Object
+    Friend Function ElementAt(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend slno As Object
+    Friend Sub ucw(ParamArray args() As Object)
+    End Sub
+    Friend Sub uda(ParamArray args() As Object)
+    End Sub
+    Friend ReportTitle As Object
+    Friend WindowPosition As Object
+    Friend CheckExp As Object
+    Friend CheckReceipt As Object
+    Friend CheckProjectProvison As Object
+    Friend CheckProjectUsed As Object
+    Friend CheckParticpant As Object
+End Class

@@ -1,0 +1,310 @@
+' Members that the pieces of cls_ImportForm23AC use and no piece declares, written from their callers.
+Partial Class cls_ImportForm23AC
+    Public Function abds(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Public Sub abdt(ByVal arg1 As Object)
+    End Sub
+    Public Function abdu(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Public Function abdy() As Object
+        Return Nothing
+    End Function
+    Public Function abdz() As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class Arabi_Import23AC
+        Public Const VISIBLE_TRUE As String = ""
+    End Class
+    Friend Const ART62_DATI As String = ""
+    Friend ART62_MAGAZZINO As Object
+    Friend ART62_QUOTIDIANO As Object
+    Friend ART62_TIPO_RET As Object
+    Friend ART62_TOTALE_COMPONENTI As Object
+    Friend Function changersrcd(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function CleanStringForXML(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class cls_ColOrderByNumbers23AC
+        Public Const Col_First As String = "Col_First"
+        Public Const currency As String = "currency"
+    End Class
+    Friend NotInheritable Class cls_ColumnNames23AC
+        Public Const Element As String = "Element"
+        Public Const PreviousValue As String = "PreviousValue"
+        Public Const Value As String = "Value"
+    End Class
+    Friend NotInheritable Class cls_FinancialValidations23AC
+        Public Const cls_ColumnNames23AC As String = ""
+        Public Const cls_ReportKind23AC As String = ""
+        Public Const cls_TablesNames23AC As String = ""
+    End Class
+    Friend NotInheritable Class cls_ReportKind23AC
+        Public Const Original As String = ""
+        Public Const Standard As String = ""
+        Public Const Summary As String = ""
+    End Class
+    Friend NotInheritable Class cls_T0802ElementConstant23AC
+        Public Const VCp_Amortization As String = ""
+        Public Const VCp_Bank_charges As String = ""
+        Public Const VCp_Interest As String = ""
+        Public Const VCp_Interest1 As String = ""
+        Public Const VCp_Interest_expense As String = ""
+        Public Const VCp_Lease_interest As String = ""
+        Public Const VCp_Lease_interest1 As String = ""
+        Public Const VCp_Others As String = ""
+        Public Const VPr_Amortization As String = ""
+        Public Const VPr_Bank_charges As String = ""
+        Public Const VPr_Interest As String = ""
+        Public Const VPr_Interest1 As String = ""
+        Public Const VPr_Interest_expense As String = ""
+        Public Const VPr_Lease_interest As String = ""
+        Public Const VPr_Lease_interest1 As String = ""
+        Public Const VPr_Others As String = ""
+        Public Const ValCp_Advertising As String = ""
+        Public Const ValCp_Amortisation As String = ""
+        Public Const ValCp_Amortisation_expense As String = ""
+        Public Const ValCp_Bad_debts As String = ""
+        Public Const ValCp_Commission As String = ""
+        Public Const ValCp_Communication As String = ""
+        Public Const ValCp_Deferred_tax As String = ""
+        Public Const ValCp_Depreciation As String = ""
+        Public Const ValCp_Depreciation_expense As String = ""
+        Public Const ValCp_Disposal_gain As String = ""
+        Public Const ValCp_Disposal_loss As String = ""
+        Public Const ValCp_Dividend_income As String = ""
+        Public Const ValCp_Donations As String = ""
+        Public Const ValCp_EDic As String = ""
+        Public Const ValCp_Employee_welfare As String = ""
+        Public Const ValCp_End_of_service As String = ""
+        Public Const ValCp_Exchange_gain As String = ""
+        Public Const ValCp_Exchange_loss As String = ""
+        Public Const ValCp_Human_resources As String = ""
+        Public Const ValCp_Impairment As String = ""
+        Public Const ValCp_Impairment_receivables As String = ""
+        Public Const ValCp_Income_tax As String = ""
+        Public Const ValCp_Insurance As String = ""
+        Public Const ValCp_Investment_gains As String = ""
+        Public Const ValCp_Other_income As String = ""
+        Public Const ValCp_Other_welfare As String = ""
+        Public Const ValCp_Others As String = ""
+        Public Const ValCp_Professional_fees As String = ""
+        Public Const ValCp_Promotion As String = ""
+        Public Const ValCp_Provisions As String = ""
+        Public Const ValCp_Rent As String = ""
+        Public Const ValCp_Repairs As String = ""
+        Public Const ValCp_Research_development As String = ""
+        Public Const ValCp_Royalties As String = ""
+        Public Const ValCp_Salaries As String = ""
+        Public Const ValCp_Scrap_sales As String = ""
+        Public Const ValCp_Share_of_loss As String = ""
+        Public Const ValCp_Share_of_profit As String = ""
+        Public Const ValCp_Social As String = ""
+        Public Const ValCp_Social_insurance As String = ""
+        Public Const ValCp_Stationery As String = ""
+        Public Const ValCp_Subscriptions As String = ""
+        Public Const ValCp_Transport As String = ""
+        Public Const ValCp_Travel As String = ""
+        Public Const ValCp_Wage As String = ""
+        Public Const ValCp_Water_electricity As String = ""
+        Public Const ValCp_Zakat As String = ""
+        Public Const ValCp_Zakat_adjustment As String = ""
+        Public Const ValPr_Advertising As String = ""
+        Public Const ValPr_Amortisation As String = ""
+        Public Const ValPr_Amortisation_expense As String = ""
+        Public Const ValPr_Bad_debts As String = ""
+        Public Const ValPr_Commission As String = ""
+        Public Const ValPr_Communication As String = ""
+        Public Const ValPr_Deferred_tax As String = ""
+        Public Const ValPr_Depreciation As String = ""
+        Public Const ValPr_Depreciation_expense As String = ""
+        Public Const ValPr_Disposal_gain As String = ""
+        Public Const ValPr_Disposal_loss As String = ""
+        Public Const ValPr_Dividend_income As String = ""
+        Public Const ValPr_Donations As String = ""
+        Public Const ValPr_EDic As String = ""
+        Public Const ValPr_Employee_welfare As String = ""
+        Public Const ValPr_End_of_service As String = ""
+        Public Const ValPr_Exchange_gain As String = ""
+        Public Const ValPr_Exchange_loss As String = ""
+        Public Const ValPr_Human_resources As String = ""
+        Public Const ValPr_Impairment As String = ""
+        Public Const ValPr_Impairment_receivables As String = ""
+        Public Const ValPr_Income_tax As String = ""
+        Public Const ValPr_Insurance As String = ""
+        Public Const ValPr_Investment_gains As String = ""
+        Public Const ValPr_Other_income As String = ""
+        Public Const ValPr_Other_welfare As String = ""
+        Public Const ValPr_Others As String = ""
+        Public Const ValPr_Professional_fees As String = ""
+        Public Const ValPr_Promotion As String = ""
+        Public Const ValPr_Provisions As String = ""
+        Public Const ValPr_Rent As String = ""
+        Public Const ValPr_Repairs As String = ""
+        Public Const ValPr_Research_development As String = ""
+        Public Const ValPr_Royalties As String = ""
+        Public Const ValPr_Salaries As String = ""
+        Public Const ValPr_Scrap_sales As String = ""
+        Public Const ValPr_Share_of_loss As String = ""
+        Public Const ValPr_Share_of_profit As String = ""
+        Public Const ValPr_Social As String = ""
+        Public Const ValPr_Social_insurance As String = ""
+        Public Const ValPr_Stationery As String = ""
+        Public Const ValPr_Subscriptions As String = ""
+        Public Const ValPr_Transport As String = ""
+        Public Const ValPr_Travel As String = ""
+        Public Const ValPr_Wage As String = ""
+        Public Const ValPr_Water_electricity As String = ""
+        Public Const ValPr_Zakat As String = ""
+        Public Const ValPr_Zakat_adjustment As String = ""
+        Public Const cp_Depreciation As String = ""
+        Public Const cp_Disposal As String = ""
+        Public Const cp_Dividend_income As String = ""
+        Public Const cp_Exchange As String = ""
+        Public Const cp_General_administrative As String = ""
+        Public Const cp_Impairment_receivables As String = ""
+        Public Const cp_Income_tax As String = ""
+        Public Const cp_Interest As String = ""
+        Public Const cp_Interest_expense As String = ""
+        Public Const cp_Lease_interest As String = ""
+        Public Const cp_Other_income As String = ""
+        Public Const cp_Other_operating As String = ""
+        Public Const cp_Research_development As String = ""
+        Public Const cp_Selling As String = ""
+        Public Const cp_Share_of_profit As String = ""
+        Public Const cp_Utilities As String = ""
+        Public Const cp_Wage As String = ""
+        Public Const cp_Zakat As String = ""
+    End Class
+    Friend NotInheritable Class cls_T0803ElementConstant23AC
+        Public Const ValCp_Depre_amort As String = ""
+        Public Const ValCp_Depreciation As String = ""
+        Public Const ValCp_Insurance As String = ""
+        Public Const ValCp_Lease As String = ""
+        Public Const ValCp_Other_benefits As String = ""
+        Public Const ValCp_Other_general As String = ""
+        Public Const ValCp_Rent As String = ""
+        Public Const ValCp_Social As String = ""
+        Public Const ValCp_Trainning As String = ""
+        Public Const ValCp_Vehicle As String = ""
+        Public Const ValCp_Wage As String = ""
+        Public Const ValCp_Wage_social_other As String = ""
+        Public Const ValCp_Warehouse As String = ""
+        Public Const ValCp_manage_office As String = ""
+        Public Const ValPr_Depre_amort As String = ""
+        Public Const ValPr_Depreciation As String = ""
+        Public Const ValPr_Insurance As String = ""
+        Public Const ValPr_Lease As String = ""
+        Public Const ValPr_Other_benefits As String = ""
+        Public Const ValPr_Other_general As String = ""
+        Public Const ValPr_Rent As String = ""
+        Public Const ValPr_Social As String = ""
+        Public Const ValPr_Trainning As String = ""
+        Public Const ValPr_Vehicle As String = ""
+        Public Const ValPr_Wage As String = ""
+        Public Const ValPr_Wage_social_other As String = ""
+        Public Const ValPr_Warehouse As String = ""
+        Public Const ValPr_manage_office As String = ""
+        Public Const cp_Other_expenses As String = ""
+        Public Const cp_Selling_general As String = ""
+        Public Const cp_Total_expenses As String = ""
+        Public Const cp_Wage_social_other As String = ""
+    End Class
+    Friend NotInheritable Class ClsCommon
+        Public Const ApplicationTitle As String = ""
+        Public Shared Function CheckNull(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function CopyFile(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function CountryID(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function GetYesNoSelection(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function IsNull(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function StateId(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Const UserLogId As String = ""
+    End Class
+    Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_NOME As Object
+    Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_PERIODO_IMPOSTA As Object
+    Friend CONTAB_GIORNALI_NOME As Object
+    Friend CONTAB_GIORNALI_PERIODO_IMPOSTA As Object
+    Friend Function CopyFile(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend DatasetNewTag As Object
+    Friend Sub DeleteTagData(ByVal arg1 As Object)
+    End Sub
+    Friend dtResult As Object
+    Friend FYearCr As Integer
+    Friend FYearCur As Integer
+    Friend FYearPr As Object
+    Friend FYearPre As Object
+    Friend FYearPreNumber As Object
+    Friend Function GetCommon(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Const GIOR_IVA_ALREADY_IMPORTED As String = ""
+    Friend ID_CODICE_FORNITURA As Object
+    Friend Sub importAttachment()
+    End Sub
+    Friend Const INFO_ALREADY_IMPORTED As String = ""
+    Friend Sub load_contexts()
+    End Sub
+    Friend NotInheritable Class m_utility
+        Public Shared Function UnZipAFile(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend Const MAIN_TITLE_MESSAGE As String = ""
+    Friend MSG_ADD As Object
+    Friend MSG_ALREADY_EXISTS As Object
+    Friend myRow As Object
+    Friend Sub ReadTagData(ByVal arg1 As Object)
+    End Sub
+    Friend Function ReplacetextValueX(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function save_Balance() As Object
+        Return Nothing
+    End Function
+    Friend Function save_Ccf() As Object
+        Return Nothing
+    End Function
+    Friend Sub save_contexts()
+    End Sub
+    Friend Sub save_financialTag(ByVal arg1 As Object)
+    End Sub
+    Friend Sub SaveCompanyTagData(ByVal arg1 As Object)
+    End Sub
+    Friend Sub SaveTagData(ByVal arg1 As Object)
+    End Sub
+    Friend Sub ShowProgress()
+    End Sub
+    Friend StrFPFRN As Object
+    Friend TransactionScopePb As Object
+    Friend Const VServerName As String = ""
+    Public Function zvw(Optional ByVal arg1 As Object = Nothing) As Object
+        Return Nothing
+    End Function
+    Public Sub zvx(Optional ByVal arg1 As Object = Nothing)
+    End Sub
+    Public Sub zvy()
+    End Sub
+    Public Sub zvz(ByVal arg1 As Object)
+    End Sub
+    Public Sub zwa()
+    End Sub
+    Public Sub zwb()
+    End Sub
+End Class

@@ -1,0 +1,40 @@
+' Members that the pieces of frm_AccountType use and no piece declares, written from their callers.
+Partial Class frm_AccountType
+    Friend Const CERTIFICATE_ACCOUNTANT_TYPE As String = ""
+    Friend CERTIFICATE_ASS As Object
+    Friend Const CERTIFICATE_ASS_FW As String = ""
+    Friend CERTIFICATE_CA As Object
+    Friend CERTIFICATE_COA As Object
+    Friend CERTIFICATE_CS As Object
+    Friend CERTIFICATE_CSJ As Object
+    Friend Const CERTIFICATE_DISPLAY_NAME As String = ""
+    Friend Const CERTIFICATE_FLAGC1 As String = ""
+    Friend Const CERTIFICATE_FORM_NAME As String = ""
+    Friend CERTIFICATE_FW As Object
+    Friend CERTIFICATE_ID As Object
+    Friend Const CERTIFICATE_MEMBER_NO As String = ""
+    Friend NotInheritable Class ConstValue
+        Public Const Delete As String = ""
+        Public Const Undelete As String = ""
+    End Class
+    Friend DBM As Object
+    Friend Function DecodeString(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Sub DialogBoxRightToLeft(ByVal arg1 As Object)
+    End Sub
+    Friend frm_Main As Object
+    Friend Sub ListViewRightToLeft(ByVal arg1 As Object)
+    End Sub
+    Public mdr As System.Windows.Forms.DialogResult
+    Friend Const MSG_DeleteCertificateName As String = ""
+    Friend Const MSG_NeedCertificateMemberShip As String = ""
+    Friend Const MSG_SuccessDeleteRecord As String = ""
+    Friend Const MSG_SuccessUpdated As String = ""
+    Friend Const MSG_VNeedCertificateDisplayName As String = ""
+    Friend Const MSG_VNeedCertificateName As String = ""
+    Friend Const MSG_VNeedSelectRecord As String = ""
+    Friend Const MsgBoxApplication As String = ""
+    Friend Const TABLE_DESIGNATION As String = ""
+    Friend WatchCertificateVideoName As Object
+End Class

@@ -1,0 +1,81 @@
+' Members that the pieces of frm_BoardMeeting use and no piece declares, written from their callers.
+Partial Class frm_BoardMeeting
+    Friend NotInheritable Class C_TABLE_NAME
+        Public Const BoardMeetingDetail_Table As String = "BoardMeetingDetail_Table"
+        Public Const BoardMeetingHeader_Table As String = "BoardMeetingHeader_Table"
+        Public Const CommitteeMaster_Table As String = "CommitteeMaster_Table"
+        Public Const Company_Committee_Member_Table As String = "Company_Committee_Member_Table"
+        Public Const Logic As String = "Logic"
+        Public Const MeetingAttendList_Table As String = "MeetingAttendList_Table"
+        Public Const TempNodeData_Table As String = "TempNodeData_Table"
+        Public Const Templates_Table As String = "Templates_Table"
+    End Class
+    Friend NotInheritable Class CastList
+        Public Const BM001 As String = ""
+        Public Const BoardMeeting001 As String = ""
+        Public Const Signature As String = ""
+        Public Const Subcommittee As String = ""
+    End Class
+    Friend Function CheckNothing(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As String
+        Return ""
+    End Function
+    Friend Sub cleargrid()
+    End Sub
+    Friend NotInheritable Class CommitteeType
+        Public Const Board As String = ""
+        Public Const Executive As String = ""
+        Public Const Secretary As String = ""
+    End Class
+    Friend Sub ConvForm(ByVal arg1 As Object)
+    End Sub
+    Friend Function GetCurrentSelectedIndex(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class GlobalCL
+        Public Const ReportTypeReviewBoardID As String = ""
+    End Class
+    Friend Function IsNotNull(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Friend NotInheritable Class lvwBrdResolution
+        Public Shared Function FindItemWithText(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Const Items As String = ""
+        Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend NotInheritable Class lvwTaskDetails
+        Public Const Items As String = ""
+        Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend NotInheritable Class Mc
+        Public Const VersionStr As String = ""
+        Public Const str_MasterResolution As String = ""
+    End Class
+    Friend Function MergeName(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function NullToBoolean(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class RegisClient
+        Public Const CurrentCommID As String = ""
+        Public Const CurrentSchemaID As String = ""
+    End Class
+    Friend Sub SaveResolution(ByVal arg1 As Object)
+    End Sub
+    Friend Sub SortListView(ByVal arg1 As Object)
+    End Sub
+    Friend NotInheritable Class TableFields
+        Public Const fld_Particulars As String = "fld_Particulars"
+        Public Const flf_ResolutionNo As String = "flf_ResolutionNo"
+        Public Const resolutiondatefield As String = "resolutiondatefield"
+    End Class
+    Friend NotInheritable Class Token23AC
+        Public Const DELETE_FLAG_DELETED As String = ""
+    End Class
+End Class

@@ -1,0 +1,37 @@
+' Members that the pieces of frm_CapitalStructure use and no piece declares, written from their callers.
+Partial Class frm_CapitalStructure
+    Friend Sub ExcelToFormControlLink(ParamArray args() As Object)
+    End Sub
+    Friend appMssg As Object
+    Friend UltraTabPageControl2 As Object
+    Friend UltraTabPageControl1 As Object
+    Friend NotInheritable Class ResX_Forms
+        Public Shared Function ApplyResource(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class Fields
+        Public Shared Id As Object
+        Public Shared Amount As Object
+    End Class
+    Friend NotInheritable Class WinFormUtil
+        Public Shared Function Translator(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend MainFYear As Object
+    Friend MainUserId As Object
+    Friend UltraTabPageControl4 As Object
+    Friend UltraTextMember8 As Object
+    Friend UltraTextMember32 As Object
+    Friend UltraTextMember33 As Object
+    Friend UltraTextMember35 As Object
+    Friend UltraTextMember36 As Object
+    Friend UltraTextMember38 As Object
+    Friend UltraTextMember39 As Object
+    Friend sqlControlsSaveCollection As Object
+    Friend Sub TotSubscribedAmtCalc(ParamArray args() As Object)
+    End Sub
+    Friend Sub AmountCalc(ParamArray args() As Object)
+    End Sub
+End Class

@@ -1,0 +1,29 @@
+' Members that the pieces of frm_DetailswrtCompaniesNew use and no piece declares, written from their callers.
+Partial Class frm_DetailswrtCompaniesNew
+    Friend Const AssemblyTitle As String = ""
+    Friend Function ConvertNull_EmptyStr(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub EP(ByVal arg1 As Object)
+    End Sub
+    Friend Function Get_FinancialYear() As Object
+        Return Nothing
+    End Function
+    Friend Function Get_Value(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetConstr() As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class goFrmBSNotes
+        Public Shared Function Frm_ShareCapital(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Open_frm_DetlSpecBnkNotes(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function frm_DetailedProfitLoss(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+End Class

@@ -1,0 +1,277 @@
+' Members that the pieces of frm_Form1A use and no piece declares, written from their callers.
+Partial Class frm_Form1A
+    Friend Sub aBaoTruong(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
+    End Sub
+    Friend Sub aBaoTruongChon(ByVal arg1 As Object, ByVal arg2 As Object)
+    End Sub
+    Friend Sub aBaoVa2Truong(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
+    End Sub
+    Friend Sub aBaoVa4Truong(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object, ByVal arg5 As Object)
+    End Sub
+    Friend Sub aBaoVaTruong(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing, Optional ByVal arg4 As Object = Nothing)
+    End Sub
+    Friend Sub aBaoVaTruongKhac(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
+    End Sub
+    Friend Sub aBaoVaTruongPhu(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object)
+    End Sub
+    Friend Const actcambiarioalper As String = ""
+    Friend ActivVha As Object
+    Friend Sub Afficher_Form1A_NonBloquant(ByVal arg1 As Object)
+    End Sub
+    Friend Function aGiaTri(ByVal arg1 As Object, ByVal arg2 As Object) As String
+        Return ""
+    End Function
+    Friend Const anivcliente2 As String = ""
+    Friend Const ApplicationTitle As String = ""
+    Friend Sub aTruong_btl_1()
+    End Sub
+    Friend WithEvents btn_Address_to_reg_office As New Button
+    Friend Sub Btn_recuperer_Click()
+    End Sub
+    Friend calculo As Object
+    Friend Const cambiarioalper As String = ""
+    Friend WithEvents CB_afectada As New ComboBox
+    Friend WithEvents CB_concentrar As New ComboBox
+    Friend WithEvents CB_municipal As New ComboBox
+    Friend WithEvents ch_dont_state_Address As New CheckBox
+    Friend Sub Chkan_CheckedChanged()
+    End Sub
+    Friend NotInheritable Class classGlobal
+        Public Const gstrApplicationName As String = ""
+    End Class
+    Friend NotInheritable Class classroutines
+        Public Shared Function gfocustext(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend WithEvents cmbField06 As New ComboBox
+    Friend WithEvents cmbField07 As New ComboBox
+    Friend WithEvents cmbField08 As New ComboBox
+    Friend WithEvents cmbField24 As New ComboBox
+    Friend Const conf_inf_dev As String = ""
+    Friend Const conf_inf_nomb As String = ""
+    Friend Const conf_inf_nomb_ec As String = ""
+    Friend Const conf_inf_nomb_pl As String = ""
+    Friend Const conf_inf_nomb_pr_2 As String = ""
+    Friend Const conf_inf_noobl As String = ""
+    Friend Const cPR120 As String = ""
+    Friend Const cPR144 As String = ""
+    Friend Const cPR185 As String = ""
+    Friend Const cPR4510 As String = ""
+    Friend Const cPR4860 As String = ""
+    Friend Const cPR50 As String = ""
+    Friend Const cPR500 As String = ""
+    Friend cTAB4 As Object
+    Friend Const Discapacidad As String = ""
+    Friend WithEvents dtpField01 As New DateTimePicker
+    Friend Const entidadfinanciera As String = ""
+    Friend NotInheritable Class env
+        Public Const aCommand As String = ""
+    End Class
+    Friend Sub fn_After_Save()
+    End Sub
+    Friend Function fn_IsNull(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub fn_Set_Address_Details()
+    End Sub
+    Friend Sub fn_Set_Form1A_Details()
+    End Sub
+    Friend Sub fn_Set_Promoter_Details()
+    End Sub
+    Friend Sub fn_Update_Saved_ID(ByVal arg1 As Object)
+    End Sub
+    Friend Function fn_Validate() As Object
+        Return Nothing
+    End Function
+    Friend WithEvents gb_Address_New As New GroupBox
+    Friend WithEvents gblnMakerChecker As New GroupBox
+    Friend WithEvents groupBox8 As New GroupBox
+    Friend WithEvents grp_reg_office_detail As New GroupBox
+    Friend Const gstrCINFCRN As String = ""
+    Friend IdForm1A As Object
+    Friend WithEvents inpField03 As New TextBox
+    Friend WithEvents inpField09 As New TextBox
+    Friend WithEvents inpField42 As New TextBox
+    Friend WithEvents lblChargeInMCA As New Label
+    Friend WithEvents lblField01 As New Label
+    Friend WithEvents lblField02 As New Label
+    Friend WithEvents lblField03 As New Label
+    Friend WithEvents lblField06 As New Label
+    Friend WithEvents lblField07 As New Label
+    Friend WithEvents lblField08 As New Label
+    Friend WithEvents lblField09 As New Label
+    Friend WithEvents lblField10 As New Label
+    Friend WithEvents lblField11 As New Label
+    Friend WithEvents lblField12 As New Label
+    Friend WithEvents lblField13 As New Label
+    Friend WithEvents lblField14 As New Label
+    Friend WithEvents lblField15 As New Label
+    Friend WithEvents lblField16 As New Label
+    Friend WithEvents lblField17 As New Label
+    Friend WithEvents lblField18 As New Label
+    Friend WithEvents lblField19 As New Label
+    Friend WithEvents lblField20 As New Label
+    Friend WithEvents lblField21 As New Label
+    Friend WithEvents lblField22 As New Label
+    Friend WithEvents lblField23 As New Label
+    Friend WithEvents lblField24 As New Label
+    Friend WithEvents lblField25 As New Label
+    Friend WithEvents lblField26 As New Label
+    Friend WithEvents lblField27 As New Label
+    Friend WithEvents lblField28 As New Label
+    Friend WithEvents lblField29 As New Label
+    Friend WithEvents lblField30 As New Label
+    Friend WithEvents lblField31 As New Label
+    Friend WithEvents lblField32 As New Label
+    Friend WithEvents lblField33 As New Label
+    Friend WithEvents lblField34 As New Label
+    Friend WithEvents lblField35 As New Label
+    Friend WithEvents lblField36 As New Label
+    Friend WithEvents lblField37 As New Label
+    Friend WithEvents lblField38 As New Label
+    Friend WithEvents lblField39 As New Label
+    Friend WithEvents lblField40 As New Label
+    Friend WithEvents lblField41 As New Label
+    Friend WithEvents lblField42 As New Label
+    Friend WithEvents lblGSMExemption As New Label
+    Friend Const msgaddress As String = ""
+    Friend Function Obtener_DatosxReferencia(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Const Quisdatos As String = ""
+    Friend WithEvents rad__tamuytaiduong_c As New RadioButton
+    Friend WithEvents rad_baocaoketqua_c As New RadioButton
+    Friend WithEvents rad_chuyengiao_c_truong As New RadioButton
+    Friend WithEvents rad_cptiencongtrinh_c As New RadioButton
+    Friend WithEvents rad_dacuatoichuc_m As New RadioButton
+    Friend WithEvents rad_dieugiaotra_c_truong As New RadioButton
+    Friend WithEvents rad_doichieu_soketoan As New RadioButton
+    Friend WithEvents rad_hdddnochi_c As New RadioButton
+    Friend WithEvents rad_hdmddttt_c As New RadioButton
+    Friend WithEvents rad_ktgiatriuoctinh_khinoduoc_c As New RadioButton
+    Friend WithEvents rad_nguoiphutrach_c_Truong As New RadioButton
+    Friend WithEvents rad_phanhuakhach_c As New RadioButton
+    Friend WithEvents rad_PhatHanhCo_c As New RadioButton
+    Friend WithEvents rad_TraCoTuc_c As New RadioButton
+    Friend WithEvents rad_UyQuyenPhatHanhCo_c As New RadioButton
+    Friend WithEvents RB_igual_afectada As New RadioButton
+    Friend WithEvents rb_State_Proposed As New RadioButton
+    Friend WithEvents rdoField02No As New RadioButton
+    Friend WithEvents rdoField02Yes As New RadioButton
+    Friend WithEvents rdoField12 As New RadioButton
+    Friend WithEvents rdoField13 As New RadioButton
+    Friend WithEvents rdoField14 As New RadioButton
+    Friend WithEvents rdoField15 As New RadioButton
+    Friend WithEvents rdoField16A As New RadioButton
+    Friend WithEvents rdoField16B As New RadioButton
+    Friend WithEvents rdoField23 As New RadioButton
+    Friend WithEvents rdoField25 As New RadioButton
+    Friend WithEvents rdoField26 As New RadioButton
+    Friend WithEvents rdoField27No As New RadioButton
+    Friend WithEvents rdoField27Yes As New RadioButton
+    Friend WithEvents rdoField35 As New RadioButton
+    Friend WithEvents rdoField36 As New RadioButton
+    Friend WithEvents rdoField37 As New RadioButton
+    Friend WithEvents rdoField38 As New RadioButton
+    Friend WithEvents rdoField39 As New RadioButton
+    Friend WithEvents rdoField40 As New RadioButton
+    Friend WithEvents rdoGSMExemption_NoInformation As New RadioButton
+    Friend WithEvents rdoGSMExemption_Notified As New RadioButton
+    Friend WithEvents rdoGSMExemption_NotNotified As New RadioButton
+    Friend Function RemoveNonPrintable(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Sub Remplire_CodeComp()
+    End Sub
+    Friend Sub Remplire_Informations()
+    End Sub
+    Friend Sub Remplire_Lst_Option()
+    End Sub
+    Friend Sub Remplire_Type_Bloquant()
+    End Sub
+    Friend Sub Remplire_Type_NonBloquant()
+    End Sub
+    Friend respuesta As Object
+    Friend WithEvents tabctrl_Appointment As New TabControl
+    Friend Const tnBranch As String = ""
+    Friend Const tnComp As String = ""
+    Friend Const tnMainTable As String = ""
+    Friend WithEvents txt_cptiencongtrinh As New TextBox
+    Friend WithEvents txt_danhsach1co_0ido_c As New TextBox
+    Friend WithEvents txt_ISO_country As New TextBox
+    Friend WithEvents txt_phanhuanoikoquang_c As New TextBox
+    Friend WithEvents txt_sodong As New TextBox
+    Friend WithEvents txt_tennguoiphathanh As New TextBox
+    Friend WithEvents txt_traochole_c As New TextBox
+    Friend WithEvents txtBaoCaoTheoLoaiHinh As New TextBox
+    Friend WithEvents txtDoiTuongLamDichVuKoToan As New TextBox
+    Friend WithEvents txtDoiTuongLapBaoCao As New TextBox
+    Friend WithEvents txtDoiTuongQuanLy As New TextBox
+    Friend WithEvents txtEmailLHC As New TextBox
+    Friend WithEvents txtFaxLHC As New TextBox
+    Friend WithEvents txtField10 As New TextBox
+    Friend WithEvents txtField11 As New TextBox
+    Friend WithEvents txtField17A As New TextBox
+    Friend WithEvents txtField17B As New TextBox
+    Friend WithEvents txtField17C As New TextBox
+    Friend WithEvents txtField18A As New TextBox
+    Friend WithEvents txtField18B As New TextBox
+    Friend WithEvents txtField18C As New TextBox
+    Friend WithEvents txtField19A As New TextBox
+    Friend WithEvents txtField19B As New TextBox
+    Friend WithEvents txtField19C As New TextBox
+    Friend WithEvents txtField20A As New TextBox
+    Friend WithEvents txtField20B As New TextBox
+    Friend WithEvents txtField20C As New TextBox
+    Friend WithEvents txtField21A As New TextBox
+    Friend WithEvents txtField21B As New TextBox
+    Friend WithEvents txtField21C As New TextBox
+    Friend WithEvents txtField22A As New TextBox
+    Friend WithEvents txtField22B As New TextBox
+    Friend WithEvents txtField22C As New TextBox
+    Friend WithEvents txtField28 As New TextBox
+    Friend WithEvents txtField29 As New TextBox
+    Friend WithEvents txtField30 As New TextBox
+    Friend WithEvents txtField31 As New TextBox
+    Friend WithEvents txtField32 As New TextBox
+    Friend WithEvents txtField33 As New TextBox
+    Friend WithEvents txtGiaDauGia As New TextBox
+    Friend WithEvents txtGiaTriTaiSanVe As New TextBox
+    Friend WithEvents txtHangKiemToan As New TextBox
+    Friend WithEvents txtHoatDongNgana As New TextBox
+    Friend WithEvents txtKieuCongTy As New TextBox
+    Friend WithEvents txtLanhVucHoatDong As New TextBox
+    Friend WithEvents txtLoaiCoDongPhatHanh As New TextBox
+    Friend WithEvents txtMaCoPhieuBiTamNgung As New TextBox
+    Friend WithEvents txtMaCopPhieu As New TextBox
+    Friend WithEvents txtNganHangDangGiaoDich As New TextBox
+    Friend WithEvents txtNgayCapThanhLapHD As New TextBox
+    Friend WithEvents txtNgayCuoiKyTaiChinh As New TextBox
+    Friend WithEvents txtNgayDauKyTaiChinh As New TextBox
+    Friend WithEvents txtNgayGiaoDichTrongKy As New TextBox
+    Friend WithEvents txtNguoiCapThanhLapHD As New TextBox
+    Friend WithEvents txtNoiDangKyKinhDoanh As New TextBox
+    Friend WithEvents txtNopThueTNDN As New TextBox
+    Friend WithEvents txtPhanKhuc As New TextBox
+    Friend WithEvents txtPhuongPhapLapBCLCTT As New TextBox
+    Friend WithEvents txtSDTLHC As New TextBox
+    Friend WithEvents txtSoCoPhieuBiTamNgung As New TextBox
+    Friend WithEvents txtSoCoPhongThuHoi As New TextBox
+    Friend WithEvents txtSoCPUuDaiBiTamNgung As New TextBox
+    Friend WithEvents txtSoGiayPhepThanhLapHD As New TextBox
+    Friend WithEvents txtSoKetNgoaiBang As New TextBox
+    Friend WithEvents txtSoKetTrongBang As New TextBox
+    Friend WithEvents txtTenCopPhieu As New TextBox
+    Friend WithEvents txtTenCuaThanhVien As New TextBox
+    Friend WithEvents txtTheLoaiHoatDong As New TextBox
+    Friend WithEvents txtWebsiteLHC As New TextBox
+    Friend Const WC_Confirmation As String = ""
+    Friend NotInheritable Class WebAIRBL
+        Public Const ApplicationNAme As String = ""
+    End Class
+    Friend ws_Company_Change_Code As Object
+    Friend Function ws_ROC_Code() As Object
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,29 @@
+' Members that the pieces of frm_Form32_IntrstInOthrEntities use and no piece declares, written from their callers.
+Partial Class frm_Form32_IntrstInOthrEntities
+    Friend NotInheritable Class CommonFun
+        Public Shared Function Decrypt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+        Public Shared Function GetValueFromTable(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend StrConvEncKey As Object
+    Friend NotInheritable Class enuReadMstData
+        Public Shared DirFirstName As Object
+        Public Shared DirMiddleName As Object
+        Public Shared DirLastName As Object
+        Public Shared DirDIN As Object
+    End Class
+    Friend NotInheritable Class frm_Form32_LstEntt
+        Public Shared Details_32_LstEntt As Object
+        Public Shared Function OE_delData(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class enumRetDetail
+        Public Shared CORP_ID As Object
+        Public Shared CORP_CIN As Object
+    End Class
+    Friend sqlDB As Object
+End Class

@@ -1,0 +1,28 @@
+' Members that the pieces of frm_FormGNL3_NewOrUpdate use and no piece declares, written from their callers.
+Partial Class frm_FormGNL3_NewOrUpdate
+    Friend NotInheritable Class CUtilHelper
+        Public Shared Function AutoResizeColumns(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function CheckDBNull(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend NotInheritable Class GlobalVariableCs
+        Public Const WinForm As String = ""
+        Public Const frm_formGNL3 As String = ""
+    End Class
+    Friend NUM_ZERO As Object
+    Friend rangeChoisi As Object
+    Friend NotInheritable Class Registrant
+        Public Shared Function getBussinessPartnerCode(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend Const registrationMessageTitle As String = ""
+    Friend STR_Arial As Object
+    Friend Const STR_CONFIRM_DELETE_FISCAL_YEAR As String = ""
+    Friend Const STR_FISCALYEAR_CAN_NOT_DELETE As String = ""
+    Friend Const STR_FISCALYEAR_DELETE_SUCCESSFULLY As String = ""
+    Friend Const STR_SELECT_AT_LEAST_ONE_ROW_FISCAL_YEAR As String = ""
+End Class

@@ -1,0 +1,24 @@
+' Members that the pieces of frm_GenerateXML23ACA use and no piece declares, written from their callers.
+Partial Class frm_GenerateXML23ACA
+    Friend NotInheritable Class msMakestr
+        Public Shared Function IsNull(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Math(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function TranslateForm(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+    Friend NotInheritable Class Sessiondata
+        Public Shared Function GetFinancialYear(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Const Key As String = ""
+        Public Const MsgTitle As String = ""
+    End Class
+    Friend NotInheritable Class W23ACMain
+        Public Const newMain As String = ""
+    End Class
+End Class

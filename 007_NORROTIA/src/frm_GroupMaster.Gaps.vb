@@ -1,0 +1,11 @@
+' Members that the pieces of frm_GroupMaster use and no piece declares, written from their callers.
+Partial Class frm_GroupMaster
+    Friend Function AsString(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend INPUTTYPES_ALLCHARS As Object
+    Friend Function SetData(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend NO_SELECTION As Object
+End Class

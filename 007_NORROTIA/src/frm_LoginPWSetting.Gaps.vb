@@ -1,0 +1,8 @@
+' Members that the pieces of frm_LoginPWSetting use and no piece declares, written from their callers.
+Partial Class frm_LoginPWSetting
+    Friend NotInheritable Class EncryptionBase
+        Public Shared Function Decrypt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+End Class

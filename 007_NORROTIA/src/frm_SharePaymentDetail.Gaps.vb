@@ -1,0 +1,246 @@
+' Members that the pieces of frm_SharePaymentDetail use and no piece declares, written from their callers.
+Partial Class frm_SharePaymentDetail
+    Friend Sub __fillAllotmentStatusGrid(ByVal arg1 As Object)
+    End Sub
+    Friend Const ABdefaultcaption As String = ""
+    Friend Ahh_ResolutionDate As Object
+    Friend Const ALTERNATIVE_LIST_CateTypeId As String = ""
+    Friend bln_Update_Mode As Boolean
+    Friend Sub CalculateTotalAmount()
+    End Sub
+    Friend Function CheckUpdateMode(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Friend Sub ChkdgvPaymentDetail_CellClick()
+    End Sub
+    Friend Sub ClearAllControls()
+    End Sub
+    Friend NotInheritable Class ClientStringScript
+        Public Const gc_sc126 As String = ""
+        Public Const gc_sc201 As String = ""
+        Public Const gc_sc210 As String = ""
+        Public Const gc_sc214 As String = ""
+        Public Const gc_sc298 As String = ""
+        Public Const gc_sc608 As String = ""
+        Public Const gc_sc_AllotmentFilter As String = ""
+        Public Const gc_sc_AuthCapitalFilter As String = ""
+        Public Const gc_sc_ExistingShareCapital As String = ""
+        Public Const gc_sc_IssuedCapitalFilter As String = ""
+        Public Const gc_sc_NewShareCapital As String = ""
+    End Class
+    Friend NotInheritable Class clsConst
+        Public Const blankNumber As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Acquire_Asset_Trade_Debt As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Acquire_Asset_Trade_Debt_No As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_AllotmentStatus As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_AllotmentStatus_No As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Offer_Decline As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Offer_Decline_No As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Pay_Brokerage As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Pay_Brokerage_No As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Pay_Commission As String = ""
+        Public Const dbtf_Applicant_AllotmentStatus_Pay_Commission_No As String = ""
+        Public Const dbtf_AuthCapital_NoOfShare As String = ""
+        Public Const dbtf_AuthCapital_Price As String = ""
+        Public Const dbtf_AuthCapital_ShareDesc_Sentence As String = ""
+        Public Const dbtf_DecIncInd_IncDecOrdPrefStockNo As String = ""
+        Public Const dbtf_DecIncInd_NoOfShare As String = ""
+        Public Const dbtf_IssuedCapitalMaster_CommonAmt As String = ""
+        Public Const dbtf_IssuedCapitalMaster_CommonPremium As String = ""
+        Public Const dbtf_IssuedCapitalMaster_CumPrefAmt As String = ""
+        Public Const dbtf_IssuedCapitalMaster_CumPrefPremium As String = ""
+        Public Const dbtf_IssuedCapitalMaster_NonCumPrefAmt As String = ""
+        Public Const dbtf_IssuedCapitalMaster_NonCumPrefPremium As String = ""
+        Public Const dbtf_IssuedCapitalMaster_OrdPrefAmt As String = ""
+        Public Const dbtf_IssuedCapitalMaster_OrdPrefPremium As String = ""
+        Public Const dbtf_IssuedCapitalMaster_RedeemPrefAmt As String = ""
+        Public Const dbtf_IssuedCapitalMaster_RedeemPrefPremium As String = ""
+        Public Const dbtf_IssuedCapitalMaster_TotalPrice As String = ""
+        Public Const dbtf_ShareAllotment_NoAllotted As String = ""
+        Public Const dbtf_ShareBorMeet_MBP1_FirstMeetingDate As String = ""
+        Public Const dbtf_ShareBorMeet_MBP1_FirstMeetingDateNo As String = ""
+        Public Const dbtf_ShareDesc As String = ""
+        Public Const dbts_AltS_PaidStatus_Table As String = ""
+        Public Const dbts_AuthCapital_Table As String = ""
+        Public Const dbts_IssuedCapitalMaster_Table As String = ""
+        Public Const dbts_ShareAllotment_Table As String = ""
+        Public Const dbts_ShareBorMeet_MBP1_Table As String = ""
+        Public Const dbts_ShareIncDecDetail_DecIncInd_Table As String = ""
+        Public Const dbvs_Date_yyyyMMdd As String = ""
+        Public Const falseValue As String = ""
+        Public Const goBlank As String = ""
+        Public Const goDecrement As String = ""
+        Public Const goDoubleZero As String = ""
+        Public Const goIncrement As String = ""
+        Public Const goSelection As String = ""
+        Public Const goZero As String = ""
+        Public Const trueValue As String = ""
+    End Class
+    Friend NotInheritable Class clsMbp1Shareholder
+        Public Const enmAction As String = ""
+    End Class
+    Friend Sub Cmb_Load()
+    End Sub
+    Friend Function ConvertNull(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub dgv_SetHeadding()
+    End Sub
+    Friend Function dicTrustAmount(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Sub DisableLabel()
+    End Sub
+    Friend Sub DisableTextBox()
+    End Sub
+    Friend DrUpperBound As Object
+    Friend gCheckFalse As Object
+    Friend gCheckTrue As Object
+    Friend Sub Get_Trust_Data(ByVal arg1 As Object)
+    End Sub
+    Friend Function GetAmountPaidByShareId(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountPaybyEdocumentType(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountPaybyEdocumentTypeIntrest(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountPaybyShareId(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountPaybyShareId_Edocument(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountPaybyShareId_Intrest(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetAmountRemainPayAmt(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Sub GetDelRecord()
+    End Sub
+    Friend Function GetKeyTextByCate(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetLotsNameForAllotment_Item(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Function GetSumTotalDueAmountByNextPaymentNoAndShareId(ByVal arg1 As Object, ByVal arg2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend GlobalSchemaName As Object
+    Friend NotInheritable Class grdPayment_AdvanceTotal
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_Amount
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_DateDiff
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_DayDif
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_Pay
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_Rate
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class grdPayment_Receive
+        Public Const Index As String = ""
+    End Class
+    Friend Sub Load_AllotmentDetail(ByVal arg1 As Object)
+    End Sub
+    Friend Sub Load_PaymentDetail(ByVal arg1 As Object)
+    End Sub
+    Friend Sub Load_TrustHolderData()
+    End Sub
+    Friend Sub Load_TrustHolderPaidRecieptData()
+    End Sub
+    Friend Sub Load_VoucherWholeData(ByVal arg1 As Object)
+    End Sub
+    Friend Function MsgText(ByVal arg1 As Object) As String
+        Return ""
+    End Function
+    Friend Const New_Fixed_TotalDueAmount As String = ""
+    Friend New_Pay_Total As Object
+    Friend NotInheritable Class NextPayment_dgvcbCheck
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAllotmentLot
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountPaid
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountPay
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountReadyPay
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountShare1
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountShare2
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtAmountShare3
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtNum_Approved
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtNum_Payable
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtNum_Schedule
+        Public Const Index As String = ""
+    End Class
+    Friend NotInheritable Class NextPayment_dgvtxtSumAmountPayable
+        Public Const Index As String = ""
+    End Class
+    Friend Sub OptTransactionMode()
+    End Sub
+    Friend PAY_AllotmentId As Object
+    Friend Const PAY_AuthcapialMasterId As String = ""
+    Friend Function PayModeVSaccVoucherId(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend Const PCategoryPaid As String = ""
+    Friend Const PCategoryPayable As String = ""
+    Friend Sub ResetAmountLabels()
+    End Sub
+    Friend NotInheritable Class S_ApproveCapital
+        Public Const ShareAllotmentId As String = ""
+    End Class
+    Friend Sub setAdvanceData()
+    End Sub
+    Friend Sub SetDatasetAdvance()
+    End Sub
+    Friend Sub SetFormattedControl(ByVal arg1 As Object)
+    End Sub
+    Friend Sub SetFormEnableDisable()
+    End Sub
+    Friend Sub SetGridColumnState()
+    End Sub
+    Friend Sub SetPayGridView()
+    End Sub
+    Friend Sub SetVariableTabMas()
+    End Sub
+    Friend sharealotobject As Dictionary(Of Integer, Integer)
+    Friend Sub ShowTabPage(ByVal arg1 As Object)
+    End Sub
+    Friend sm_CoopId As Object
+    Friend Const TABLE_LIST_OF_ALTERNATIVE As String = ""
+    Friend Const TBLRCPT3 As String = ""
+    Friend TBLRCPT3_amount As Object
+    Friend Const TBLRCPT3_category As String = ""
+    Friend Const TBLRCPT3_prtflo As String = ""
+    Friend NotInheritable Class ucrShareCapitalFormat
+        Public Const ShareClass As String = ""
+    End Class
+End Class

@@ -1,0 +1,28 @@
+' Members that the pieces of frm_TempMaslist use and no piece declares, written from their callers.
+Partial Class frm_TempMaslist
+    Friend NotInheritable Class frm_menu
+        Public Shared DockPanel1 As Object
+    End Class
+    Friend frm_right As frm_Panelmain
+    Friend NotInheritable Class M
+        Public Shared ShowMessage As Object
+        Public Shared msg_del As Object
+    End Class
+    Friend NotInheritable Class OptionMode
+        Public Shared All As Object
+        Public Shared Edit As Object
+        Public Shared ImportMas As Object
+    End Class
+    Friend frm_left As frm_Panelleft
+    Friend from_toob As frm_TempBookmark
+    Friend frm_leftMinut As frm_PanelleftMinut
+    Friend frm_Rright As frm_RightPanel
+    Friend TABLE_W23AC_WORD_TEMPLATE_MASTER As Object
+    Friend Function DDUW(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
+    Friend COLUMN_TemplateName As Object
+    Friend COLUMN_FlagN3 As Object
+    Friend Sub VUDL(ParamArray args() As Object)
+    End Sub
+End Class
