@@ -99,6 +99,7 @@ Partial Public Class FormINC29Capitalstruct
     End Sub
 
     Private Sub rno()
+        Dim rni As W23ACBLL.FormNoINC_BLL, rnj As Object
         ' Creates a fresh FormNoINC_BLL on every call and keeps only the GetFrom_INC29 result in
         ' rnj. It then clears rni, so the business object is not held after the fetch.
         rni = New W23ACBLL.FormNoINC_BLL()

@@ -26,6 +26,7 @@ Partial Public Class Frm_CompanyMas
     ''' The _Self and _SelfPartner flags are reset to False on every call.
     ''' </summary>
     Public Sub SendOption(ByVal FormOpentype As Integer, Optional ByVal Isupdate As Boolean = False)
+        Dim _Isupdate As Object, _Mode As Object, _Self As Boolean, _SelfPartner As Boolean
         _Frm_Ent.SetFormSize(Me)
         ' The open type and update flag are kept in fields; Isupdate defaults to False when the
         ' caller omits it.
@@ -42,6 +43,7 @@ Partial Public Class Frm_CompanyMas
         _SelfPartner = False
     End Sub
     Private Sub LoadDistrict() Handles btnRefresh.Click, txtCinPartner.KeyDown
+        Dim _Districtdt As Object
         ' A new BLL object is created for each call and dropped right after, so only the returned
         ' district data survives, in _Districtdt.
         _XmlStructureBll = New XmlStructureMas_BLL
@@ -49,6 +51,7 @@ Partial Public Class Frm_CompanyMas
         _XmlStructureBll = Nothing
     End Sub
     Private Sub FillROC() Handles optROC.CheckedChanged
+        Dim _ROCAddress As Object
         _XmlStructureBll = New XmlStructureMas_BLL
         ' ROC data is fetched for the current _CoCode, so that field must already hold the
         ' intended company before this runs.
@@ -56,6 +59,7 @@ Partial Public Class Frm_CompanyMas
         _XmlStructureBll = Nothing
     End Sub
     Private Sub Fill_Organisation() Handles cmbCountry.SelectedIndexChanged
+        Dim _GroupBll As W23ACBLL.GroupMaster_BLL, _err As Object
         _err = BrasatiaException.BrasatiaException.getObject
         ' The new DataSet is replaced at once by the result of GroupMaster_GetData; _Ds is what
         ' FillGroupMaster later reads.
@@ -131,6 +135,7 @@ Partial Public Class Frm_CompanyMas
     ''' Fetches company details for txtCINNo and copies them onto the form.
     ''' </summary>
     Private Sub GetFromCIN() Handles cmbPartnerCountry.SelectedIndexChanged
+        Dim _Authcapital As Object, _Noofmember As Object
         frm_wait = New frm_wait
         Dim _oPreFill As CompanyPrefill
         Dim _oDoc_PreFill As Cls_ComPrefil

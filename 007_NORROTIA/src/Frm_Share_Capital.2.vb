@@ -60,6 +60,7 @@ Partial Public Class Frm_Share_Capital
     ''' 2016 and FyearBack 2015, and the print button is shown.
     ''' </summary>
     Public Sub Sendopetion()
+        Dim mGT7EInput As List(Of W23ACEntity.EntityBaseNew), nam_bao_cao As Object
         ' chktest is enabled only when LINK is exactly "1"; otherwise its enabled state is left as
         ' it was.
         If LINK = "1" Then
@@ -117,6 +118,7 @@ Partial Public Class Frm_Share_Capital
     ''' the form's Load event.
     ''' </summary>
     Private Sub init_fyear_back() Handles MyBase.Load
+        Dim DataSetFyearBack As Object
         _MGT7Business = New W23ACBLL.MGT7
         _objException = BrasatiaException.BrasatiaException.getNewObject
         DataSetFyearBack = _MGT7Business.GetDataFormMGT17(FyearBack, _objException, W23ACCommon.TennguoiSD)

@@ -9,7 +9,9 @@ Partial Class Frm_Transdetails
     End Sub
     Friend Sub cmb_load_checkpdetails()
     End Sub
-    Friend CONST As Object
+    Friend NotInheritable Class [CONST]
+        Public Const NULLVAL As Double = 0
+    End Class
     Friend NotInheritable Class ConstSET
         Public Const Allotid As String = ""
         Public Const Appid As String = ""

@@ -239,6 +239,7 @@ Public Class ListTransferdetail
     ''' built.
     ''' </summary>
     Private Sub editTransfer()
+        Dim RegistrationView As Frm_Transdetails
         waitfrm = New frm_wait
         Me.Hide()
         waitfrm.Show()
@@ -267,6 +268,7 @@ Public Class ListTransferdetail
         Call editTransfer()
     End Sub
     Private Sub newTransfer()
+        Dim RegistrationView As Frm_Transdetails
         waitfrm = New frm_wait
         Me.Hide()
         waitfrm.Show()

@@ -195,7 +195,7 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Const LdepreciationAsOnDate As String = ""
     Friend Const LgrossBlock As String = ""
     Friend Const LgrossBlockADjustment As String = ""
-    Friend lstUnits As List(Of KeyValuePair(Of String, Integer)
+    Friend lstUnits As List(Of KeyValuePair(Of String, Integer))
     Friend Const Lwdvasat As String = ""
     Friend Const LwdvasOnDate As String = ""
     Friend Const mcstrXBRLContextIDPrefix As String = ""

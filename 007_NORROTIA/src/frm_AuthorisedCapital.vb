@@ -917,6 +917,7 @@ Public Class frm_AuthorisedCapital
     ''' chosen. The panel is refilled only when an id is known.
     ''' </summary>
     Private Sub ViewChangeOfAuthriseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewChangeOfAuthriseToolStripMenuItem.Click
+        Dim frm_ChangeinAuthCap As frm_ChangeinAuthorisedCapital
         If lst_AuthCap.SelectedItems.Count > 0 Then
             Authid = CInt(Val(lst_AuthCap.SelectedItems.Item(0).SubItems.Item(0).Text))
         End If

@@ -7,13 +7,15 @@ Partial Class frm_FinancialParameNew
         Public Shared CompanyInfo As Object
         Public Shared TBRP As Object
     End Class
-    Friend NotInheritable Class ctrl
+    Friend NotInheritable Class Ctrl
+        Public Shared vCtrlID As Object
         Public Shared Function CmpTypeName(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
         Public Shared Function DbReadeNull(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
+        Public Shared Fiscal_Year As Object
     End Class
     Friend NotInheritable Class cls_FnField
         Public Shared TagName As Object
@@ -28,10 +30,6 @@ Partial Class frm_FinancialParameNew
     End Class
     Friend frm_tab5 As frm_FinParameterNew
     Friend tp_balancesheet As Object
-    Friend NotInheritable Class Ctrl
-        Public Shared vCtrlID As Object
-        Public Shared Fiscal_Year As Object
-    End Class
     Friend tb_bs01 As Object
     Friend tb_bs02 As Object
     Friend tb_bs03 As Object

@@ -42,6 +42,7 @@ Partial Public Class frm_Form18
     ''' only after all lists and company values are in place.
     ''' </summary>
     Public Sub Sendoption(ByVal FrmType As String, Optional ByVal Form18_ID As Integer = -1)
+        Dim _DataNature_ID As Object, _Form18_Frm_Type As Object, _Form18_ID As Object
         Call CenterTheForm(Me)
         _Form18_Frm_Type = FrmType
         _DataNature_ID = GCPE.GetDataNatureID()
@@ -92,6 +93,7 @@ Partial Public Class frm_Form18
     ''' the value stored in _DataNature_ID.
     ''' </summary>
     Private Sub loaddatafromRoc()
+        Dim _XmlStructureMas_BLL As XmlStructureMas_BLL, _XmlStructureMas_BLL_District As XmlStructureMas_BLL, _ds_Form18_District As Object
         _XmlStructureMas_BLL = New XmlStructureMas_BLL
 
         ' _ds_Form66_Roc is used twice: by loadComapanydata to preset DistrictCombo, and by the
@@ -136,6 +138,7 @@ Partial Public Class frm_Form18
     ''' cannot switch away from what the company record says.
     ''' </summary>
     Private Sub loadComapanydata()
+        Dim _CompanyMaster As W23ACBLL.CompanyMaster, _CompanyMaster_Address_ID_roc As Integer, _ds_CompanyMaster As Object
         _CompanyMaster = New W23ACBLL.CompanyMaster
 
         _ds_CompanyMaster = _CompanyMaster.GetCompanydata(GCPE.HostComCode)
@@ -261,6 +264,7 @@ Partial Public Class frm_Form18
     ''' its name.
     ''' </summary>
     Private Sub loadDesignation()
+        Dim _DesignationMaster As DesignationMaster
 
 
         _DesignationMaster = New DesignationMaster

@@ -112,6 +112,7 @@ Public Class frm_Form18_NewOrUpdate
     End Sub
 
     Private Sub updateForm18()
+        Dim frmForm18 As frm_Form18
         frmWaiting = New frm_wait
         Me.Hide()
 
@@ -141,6 +142,7 @@ Public Class frm_Form18_NewOrUpdate
     End Sub
 
     Private Sub createNewFile()
+        Dim frmForm18 As frm_Form18
         frmWaiting = New frm_wait
         Me.Hide()
         frmWaiting.Show()

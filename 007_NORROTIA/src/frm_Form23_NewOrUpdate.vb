@@ -103,6 +103,7 @@ Public Class frm_Form23_NewOrUpdate
     ''' the form comes back.
     ''' </summary>
     Private Sub SendTo_Edit()
+        Dim objFrm23 As frm_Form23
         wai = New frm_wait()
         Me.Hide()
         wai.Show()
@@ -128,6 +129,7 @@ Public Class frm_Form23_NewOrUpdate
     End Sub
 
     Private Sub SendTo_New()
+        Dim objFrm23 As frm_Form23
         wai = New frm_wait()
         Me.Hide()
         wai.Show()

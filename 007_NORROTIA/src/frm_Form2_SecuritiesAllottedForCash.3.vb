@@ -10,6 +10,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
     ''' False. The caller therefore sees at most one problem per call.
     ''' </summary>
     Private Function aary() As Boolean
+        Dim lbm As Object, lbn As Object
         ' Set the result to False first, so every Exit Function below returns failure without
         ' setting the result again.
         aary = False

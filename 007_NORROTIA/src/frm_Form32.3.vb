@@ -79,6 +79,7 @@ Partial Public Class frm_Form32
     ''' unchanged.
     ''' </summary>
     Public Sub Sendoption(ByVal FrmType As String, Optional ByVal Form32_ID As Integer = 0)
+        Dim pstrFrmType As Object
         Me.Centered()
         pintYear_Name = WebUtil23AC.Helper.GetYearName
         pstrFrmType = FrmType
@@ -123,12 +124,14 @@ Partial Public Class frm_Form32
     ''' the load shares. The BLL instance serves only this one call and is released right after it.
     ''' </summary>
     Private Sub init_COMBO()
+        Dim objForm32_BLL As Form32_BLL
         objForm32_BLL = New Form32_BLL
         Dataset_Cbo = objForm32_BLL.GetMasterdata(WW_UserName, pintYear_Name)
         objForm32_BLL = Nothing
     End Sub
 
     Private Sub init_Radio()
+        Dim G_Option As Object
         ' Default checked states are set first, so they stay in effect when the dataset, the table
         ' or enough rows are missing and none of the branches below runs.
         Me.rdoSoftcopy.Checked = PRTOPTION_GW05

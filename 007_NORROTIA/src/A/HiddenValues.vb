@@ -1,5 +1,6 @@
 ' Plain stand-in for the hidden-value calls A.k.sj, A.j.re, A.j.aaos and A.j.aaor that the screens
-' make. The values they hand out are hidden and nothing here holds them: each returns the empty
+' make, and for the hidden lookups A.dy.vxg/vxi/vwx/vxm, A.dv.vpb/vpd/vpg/vpi/vpj, A.fd.vxf/wam/wat
+' and A.IsXBRLDynamicForm. The values they hand out are hidden and nothing here holds them: each returns the empty
 ' value of its type ("" or 0).
 Namespace Global.A
 
@@ -20,6 +21,72 @@ Namespace Global.A
 
         Friend Function aaor(ByVal n As Integer) As Single
             Return 0
+        End Function
+    End Module
+
+    Partial Friend Module dy
+        Friend ReadOnly Property vxg As String
+            Get
+                Return ""
+            End Get
+        End Property
+
+        Friend ReadOnly Property vxi As Integer
+            Get
+                Return 0
+            End Get
+        End Property
+
+        Friend ReadOnly Property vwx As String
+            Get
+                Return ""
+            End Get
+        End Property
+
+        Friend Function vxm() As String
+            Return ""
+        End Function
+    End Module
+
+    Friend Module dv
+        Friend Function vpb(ByVal n As Integer) As String
+            Return ""
+        End Function
+
+        Friend Function vpg(ByVal n As Integer) As String
+            Return ""
+        End Function
+
+        Friend Function vpg(ByVal control As Object) As String
+            Return ""
+        End Function
+
+        Friend Function vpj(ByVal n As Integer) As String
+            Return ""
+        End Function
+
+        Friend Function vpi(ByVal value As String) As String
+            Return ""
+        End Function
+
+        Friend Function vpd(ByVal value As String) As String
+            Return ""
+        End Function
+
+        Friend Function vpd(ByVal a As String, ByVal b As String, ByVal c As String) As Boolean
+            Return False
+        End Function
+    End Module
+
+    Friend Module fd
+        Friend ReadOnly vxf As Integer = 0
+        Friend ReadOnly wam As Integer = 0
+        Friend ReadOnly wat As Integer = 0
+    End Module
+
+    Friend Module XbrlForms
+        Friend Function IsXBRLDynamicForm() As Boolean
+            Return False
         End Function
     End Module
 

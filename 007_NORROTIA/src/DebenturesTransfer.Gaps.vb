@@ -1,0 +1,18 @@
+' Members that the pieces of DebenturesTransfer use and no piece declares, written from their callers.
+Partial Class DebenturesTransfer
+    Friend Sub CallTrafficDirection(ByVal arg1 As Object)
+    End Sub
+    Friend Function IsValidString(ByVal arg1 As Object) As Boolean
+        Return False
+    End Function
+    Friend Sub SetValueWorkbook(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
+    End Sub
+    Friend NotInheritable Class TrafficDirection
+        Public Shared Function OpenFormMGT7(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function Opendirrenuration(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+End Class

@@ -1,0 +1,17 @@
+' Members that the pieces of frm_RuntimeformBM use and no piece declares, written from their callers.
+Partial Class frm_RuntimeformBM
+    Public blnOk As Object
+    Friend WithEvents grpDynamic As New GroupBox
+    Public Function ht_replacedata(ByVal arg1 As Object) As Object
+        Return Nothing
+    End Function
+    Public ht_RepOfficerData As Object
+    Friend NotInheritable Class Webtelctrl
+        Public Shared Function NullToString(ParamArray args() As Object) As String
+            Return ""
+        End Function
+        Public Shared Function NullToValue(ParamArray args() As Object) As String
+            Return ""
+        End Function
+    End Class
+End Class

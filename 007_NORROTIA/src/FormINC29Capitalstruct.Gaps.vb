@@ -1,0 +1,70 @@
+' Members that the pieces of FormINC29Capitalstruct use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class FormINC29Capitalstruct
+    Private BATAS_MODAL As Object
+    Private BATAS_SAHAM As Object
+    Friend NotInheritable Class DBApp
+        Public Shared Function GetString(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Function IfNull(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private DEFAULT_ID As Object
+    Private FIELD_Tag1 As Object
+    Private FIELD_VALUE_NAME As Object
+    Private Sub GetData()
+    End Sub
+    Private Function GetJenisPerusahaan() As Object
+        Return Nothing
+    End Function
+    Private JENIS_PERUSAHAAN_A As Object
+    Private JENIS_PERUSAHAAN_B As Object
+    Private LabelBanyaknyaSaham As Object
+    Private LabelBentukAset As Object
+    Private LabelJumlahModal As Object
+    Private LabelJumlahPenyertaan As Object
+    Private LabelModalDasar As Object
+    Private LabelModalDisetor As Object
+    Private LabelModalDitempatkan As Object
+    Private LabelModalyangDisetorOlehPemilikpenuhi As Object
+    Private LabelNominalPenyertaan As Object
+    Private LabelNominalPerLembarSaham As Object
+    Private LabelPenyertaanDasar As Object
+    Private LabelPenyertaanDitempatkan As Object
+    Private LabelSahamPenyertaan As Object
+    Private LabelSahamyangdiperdagangkandipasar As Object
+    Private LabelTotalModal As Object
+    Private LabelTotalPenyertaan As Object
+    Private LabelvolumeSahamtidakditerbitkan As Object
+    Private MSG_BENTUK_ASET_MELEBIHI As Object
+    Private MSG_MODAL_DISETOR_MELEBIHI As Object
+    Private MSG_MODAL_KOSONG As Object
+    Private MSG_MODAL_MELEBIHI As Object
+    Private MSG_MODAL_MELEBIHI_BATAS As Object
+    Private MSG_SAHAM_DIPERDAGANGKAN_KOSONG As Object
+    Private MSG_SAHAM_DIPERDAGANGKAN_MELEBIHI As Object
+    Private MSG_SAHAM_DISETOR_MELEBIHI As Object
+    Private MSG_SAHAM_MELEBIHI As Object
+    Private MSG_SAHAM_MELEBIHI_BATAS As Object
+    Private MSG_SIMPAN_DATA As Object
+    Friend NotInheritable Class NCSbmain
+        Public Shared Action As Object
+    End Class
+    Private TABLE_NAME As Object
+    Private TextBanyaknyaSahamDisetor As Object
+    Private TextNominalSahamDisetor As Object
+    Friend WithEvents WebTextBox12 As New WebTextBox
+    Friend WithEvents WebTextBox2 As New WebTextBox
+    Friend WithEvents WebTextBox28 As New WebTextBox
+    Friend WithEvents WebTextBox29 As New WebTextBox
+    Friend WithEvents WebTextBox3 As New WebTextBox
+    Friend WithEvents WebTextBox7 As New WebTextBox
+    Friend WithEvents WebTextBox8 As New WebTextBox
+    Private _initiator As Object
+    Private Sub rnq()
+    End Sub
+    Private Sub rnu()
+    End Sub
+End Class

@@ -1,0 +1,36 @@
+' Members that the pieces of FormMGT_15vb use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class FormMGT_15vb
+    Private ClsstringMDetail As Object
+    Private ClsstringorderDownbymdetID As Object
+    Private ClstrssMitemID As Object
+    Private CollemsId As Object
+    Private CollemsName As Object
+    Private Item1 As Object
+    Private Item2 As Object
+    Private Item3 As Object
+    Private ItemOrderid As Object
+    Private Function KillTask(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object) As Object
+        Return Nothing
+    End Function
+    Private MitemIds As Object
+    Private NamePDFMGT15 As Object
+    Private OptiontitlMGT15 As Object
+    Private Function RegNull(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class UtilHelper
+        Public Shared Function Combinedate(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Dateformatarea As Object
+        Public Shared Function LocalizeControl(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private knCoId As Object
+    Private knTemp As Object
+    Private knfinid As Object
+    Private pdfportable As Object
+    Private w23acCoDesc As Object
+End Class

@@ -1,0 +1,77 @@
+' Members that the pieces of Frm_AuditorMaster use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class Frm_AuditorMaster
+    Private CD_DistructID As Object
+    Private CN_AuditCategory As Object
+    Private CN_COLUMNSNAME As Object
+    Private CN_City As Object
+    Private CN_Countryid As Object
+    Private CN_DeclarationDetail As Object
+    Private CN_District As Object
+    Private CN_EmailID As Object
+    Private CN_FixedAddress1 As Object
+    Private CN_FixedAddress2 As Object
+    Private CN_ID As Object
+    Private CN_Line1 As Object
+    Private CN_Line2 As Object
+    Private CN_MembershipNo As Object
+    Private CN_Phone As Object
+    Private CN_Pin As Object
+    Private CN_StateDetail As Object
+    Private CN_Stateid As Object
+    Private CONST_INDIA As Object
+    Private CV_NUMBER As Object
+    Private CV_STRING As Object
+    Private C_AUDITORLIST As Object
+    Private ColName_DisplayName As Object
+    Private ColName_MembershipNum As Object
+    Private ColName_PAN As Object
+    Private ColumnHeader8 As Object
+    Private Sub Dof_Clear_Your_ScreenData()
+    End Sub
+    Private Function FillName_Of_M_CountryID(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function FillName_Of_M_StateID(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private GLB_MASTER_MAKER_ID As Object
+    Private GLB_MDI_PARENT As Object
+    Private GLB_MESSAGE_TITLE As Object
+    Private GlobaldtInstDate As Object
+    Private Sub LoadAddressData()
+    End Sub
+    Private MSG_6046 As Object
+    Private MSG_AUDITOR_MASTER_VIDEO As Object
+    Private MSG_AUDITOR_TEXTDEL As Object
+    Private MSG_MDI_ADDING_AUDITORLIST As Object
+    Private MSG_U00040 As Object
+    Private NONE As Object
+    Private NO_COMPANY_COLUMNS As Object
+    Private Sub Open_LstBranch_Click(ByVal p1 As Object)
+    End Sub
+    Private Sub Panel_Load_DataBinding_DDL_LL()
+    End Sub
+    Private Function ReturnString(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function ReturnValue(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+    Private Sub SETAlternateRowColor(ByVal p1 As Object)
+    End Sub
+    Private Sub Search_Assured()
+    End Sub
+    Private Sub Search_Name()
+    End Sub
+    Private Sub ShowRecord()
+    End Sub
+    Private TABLE_AuditorList As Object
+    Private UD_Amount_Table As Object
+    Private components As System.ComponentModel.Container
+    Private objMaster As Object
+    Private searchMode As Object
+    Private Function validate_all() As Object
+        Return Nothing
+    End Function
+End Class

@@ -1,0 +1,272 @@
+' Members that the pieces of Frm_Share_Capital use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class Frm_Share_Capital
+    Private Sub AddRowinMappingControl(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Friend NotInheritable Class CNt
+        Public Shared StrColID As Object
+        Public Shared StrName As Object
+        Public Shared StrDataInput As Object
+        Public Shared StrTagID As Object
+    End Class
+    Private Sub CalculateTotals()
+    End Sub
+    Private Function CheckSpecialChar(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Company_Code As Object
+    Friend NotInheritable Class CultureConfig
+        Public Shared Function ApplyCulture(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private Sub Displaydata_tableI()
+    End Sub
+    Private Sub Displaydata_tableIIA()
+    End Sub
+    Private Sub Displaydata_tableIIB()
+    End Sub
+    Private Sub Displaydata_tableIIIA()
+    End Sub
+    Private Sub Displaydata_tableIIIB()
+    End Sub
+    Private Sub Displaydata_tableIVA()
+    End Sub
+    Private Sub FillEquityShares()
+    End Sub
+    Private Sub FillPreferenceShares()
+    End Sub
+    Private Sub Formload()
+    End Sub
+    Private Fyear As Object
+    Private FyearBack As Object
+    Private G7 As Object
+    Private G7D As Object
+    Private G7Filter As Object
+    Private G7Filter2 As Object
+    Friend WithEvents GetTextBox_Azioni_Di_Rispar_55 As New TextBox
+    Friend WithEvents GetTextBox_Azioni_Interamente_Liberate_Soci As New TextBox
+    Friend WithEvents GetTextBox_Azioni_Li_Rispar_56 As New TextBox
+    Friend WithEvents GetTextBox_Azioni_Li_Rispar_57 As New TextBox
+    Friend WithEvents GetTextBox_Azioni_Ordinarie_05 As New TextBox
+    Friend WithEvents GetTextBox_Nume_Azioni_Proprie_Possedut_62 As New TextBox
+    Friend WithEvents GetTextBox_Nume_Azioni_Proprie_Possedut_64 As New TextBox
+    Friend WithEvents GetTextBox_Nume_Azioni_Proprie_Possedut_66 As New TextBox
+    Friend WithEvents GetTextBox_TOTALE_Azioni_Di_Risparmio_03_Numero_Azioni As New TextBox
+    Friend WithEvents GetTextBox_TOTALE_Azioni_Ordinarie_05_Numero_Azioni As New TextBox
+    Friend WithEvents GetTextBox_TOTALE_Azioni_Proprie_68_69 As New TextBox
+    Private Function Is_AC_Complete_Base_on_Version() As Object
+        Return Nothing
+    End Function
+    Private LINK As Object
+    Private Sub LoadPreviousYear()
+    End Sub
+    Private Sub LoadValues()
+    End Sub
+    Private Sub ReloadData()
+    End Sub
+    Private Sub SaveEquityShares()
+    End Sub
+    Private Sub SavePreferenceShares()
+    End Sub
+    Private Sub SeTXTVToTextbox(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub SetCellValue(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub SetSavedValue(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub SetSourceValue(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub SetTextValueToTextBox(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Friend WithEvents Txt_R10 As New TextBox
+    Friend WithEvents Txt_R10C4 As New TextBox
+    Friend WithEvents Txt_R2C1 As New TextBox
+    Friend WithEvents Txt_R2C2 As New TextBox
+    Friend WithEvents Txt_R2C3 As New TextBox
+    Friend WithEvents Txt_R2C4 As New TextBox
+    Friend WithEvents Txt_R3C4 As New TextBox
+    Friend WithEvents Txt_R4C4 As New TextBox
+    Friend WithEvents Txt_R5 As New TextBox
+    Friend WithEvents Txt_R5C4 As New TextBox
+    Friend WithEvents Txt_R6C1 As New TextBox
+    Friend WithEvents Txt_R6C2 As New TextBox
+    Friend WithEvents Txt_R6C3 As New TextBox
+    Friend WithEvents Txt_R6C4 As New TextBox
+    Friend WithEvents Txt_R7C4 As New TextBox
+    Friend WithEvents Txt_R8C4 As New TextBox
+    Friend WithEvents Txt_R9C4 As New TextBox
+    Private Function ValidateEntries() As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class VarsV
+        Public Shared MsgTitle As Object
+    End Class
+    Private _MGT7Business As W23ACBLL.MGT7
+    Private _objException As Object
+    Private Function aaqk() As Object
+        Return Nothing
+    End Function
+    Private g7CDecreaseFlagc1 As Object
+    Private g7CIncreaseFlagc1 As Object
+    Private g7DChildSingleIncreaseFilter As Object
+    Private g_objFormManager As Object
+    Private g_sCaption As Object
+    Private g_sUserCode As Object
+    Private gpt As Object
+    Private gsd As Object
+    Private idxClassCol As Object
+    Private idxClassCol1 As Object
+    Private idxClassName As Object
+    Private idxClassName1 As Object
+    Private idxContentMGT7 As Object
+    Private idxContentMGT71 As Object
+    Private keyCollumn As Object
+    Private m_rm As Object
+    Private ngay_bao_cao As Object
+    Private Function subchknull(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
+        Return Nothing
+    End Function
+    Private tagColumnpkh As Object
+    Friend WithEvents tbinc As New TextBox
+    Friend WithEvents tbxAfter_CurrencyDifference As New TextBox
+    Friend WithEvents tbxAfter_ExtendOfParticipation As New TextBox
+    Friend WithEvents tbxAfter_OtherInternalBudget As New TextBox
+    Friend WithEvents tbxAfter_Premium As New TextBox
+    Friend WithEvents tbxAfter_PreviousProfit As New TextBox
+    Friend WithEvents tbxAfter_SecretProfit As New TextBox
+    Friend WithEvents tbxAfter_Total As New TextBox
+    Friend WithEvents tbxAfter_value As New TextBox
+    Friend WithEvents tbxEndQuarter_Value As New TextBox
+    Friend WithEvents tbxExtendOfParticipation_Value As New TextBox
+    Friend WithEvents tbxTreasuryShare_Value As New TextBox
+    Friend WithEvents tbx_After_RevaluationSurplusGains_value As New TextBox
+    Friend WithEvents tbx_RevaluationSurplusGains_value As New TextBox
+    Friend WithEvents tbx_eQuarterEnd_RevaluationSurplusGains_value As New TextBox
+    Friend WithEvents tbx_pre_RevaluationSurplusGains_value As New TextBox
+    Friend WithEvents tbxeQuarterEnd_value As New TextBox
+    Friend WithEvents tbxpreviousquarterend_value As New TextBox
+    Private Function trimfun(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend WithEvents txt149HHF As New TextBox
+    Friend WithEvents txt149HHK As New TextBox
+    Friend WithEvents txt149HHT As New TextBox
+    Friend WithEvents txtE1_20_year As New TextBox
+    Friend WithEvents txtE1_22_year As New TextBox
+    Friend WithEvents txtE1_23_year As New TextBox
+    Friend WithEvents txtE1_24_year As New TextBox
+    Friend WithEvents txtE1_25_year As New TextBox
+    Friend WithEvents txtE1_27 As New TextBox
+    Friend WithEvents txtE1_27_year As New TextBox
+    Friend WithEvents txtE1_28 As New TextBox
+    Friend WithEvents txtE1_28_year As New TextBox
+    Friend WithEvents txtE1_29 As New TextBox
+    Friend WithEvents txtE1_29_year As New TextBox
+    Friend WithEvents txtF1_11 As New TextBox
+    Friend WithEvents txtF1_12 As New TextBox
+    Friend WithEvents txtF1_13 As New TextBox
+    Friend WithEvents txtF1_14 As New TextBox
+    Friend WithEvents txtF1_15 As New TextBox
+    Friend WithEvents txtF1_20_year As New TextBox
+    Friend WithEvents txtF1_22_year As New TextBox
+    Friend WithEvents txtF1_23_year As New TextBox
+    Friend WithEvents txtF1_24_year As New TextBox
+    Friend WithEvents txtF1_25_year As New TextBox
+    Friend WithEvents txtF1_26 As New TextBox
+    Friend WithEvents txtF1_26_year As New TextBox
+    Friend WithEvents txtF1_27 As New TextBox
+    Friend WithEvents txtF1_27_year As New TextBox
+    Friend WithEvents txtF1_28 As New TextBox
+    Friend WithEvents txtF1_28_year As New TextBox
+    Friend WithEvents txtF1_29 As New TextBox
+    Friend WithEvents txtF1_29_year As New TextBox
+    Friend WithEvents txtF1_31 As New TextBox
+    Friend WithEvents txtF1_32 As New TextBox
+    Friend WithEvents txtF1_32_year As New TextBox
+    Friend WithEvents txtF1_33 As New TextBox
+    Friend WithEvents txtF1_33_year As New TextBox
+    Friend WithEvents txtF1_40 As New TextBox
+    Friend WithEvents txtF1_40_year As New TextBox
+    Friend WithEvents txtF1_41 As New TextBox
+    Friend WithEvents txtF1_41_year As New TextBox
+    Friend WithEvents txtG1_11 As New TextBox
+    Friend WithEvents txtG1_12 As New TextBox
+    Friend WithEvents txtG1_13 As New TextBox
+    Friend WithEvents txtG1_14 As New TextBox
+    Friend WithEvents txtG1_15 As New TextBox
+    Friend WithEvents txtG1_19 As New TextBox
+    Friend WithEvents txtG1_20_year As New TextBox
+    Friend WithEvents txtG1_22_year As New TextBox
+    Friend WithEvents txtG1_23_year As New TextBox
+    Friend WithEvents txtG1_24_year As New TextBox
+    Friend WithEvents txtG1_25_year As New TextBox
+    Friend WithEvents txtG1_26 As New TextBox
+    Friend WithEvents txtG1_26_year As New TextBox
+    Friend WithEvents txtG1_27 As New TextBox
+    Friend WithEvents txtG1_27_year As New TextBox
+    Friend WithEvents txtG1_28 As New TextBox
+    Friend WithEvents txtG1_28_year As New TextBox
+    Friend WithEvents txtG1_29 As New TextBox
+    Friend WithEvents txtG1_29_year As New TextBox
+    Friend WithEvents txtG1_32 As New TextBox
+    Friend WithEvents txtG1_32_year As New TextBox
+    Friend WithEvents txtG1_33 As New TextBox
+    Friend WithEvents txtG1_33_year As New TextBox
+    Friend WithEvents txtG1_40 As New TextBox
+    Friend WithEvents txtG1_40_year As New TextBox
+    Friend WithEvents txtG1_41 As New TextBox
+    Friend WithEvents txtG1_41_year As New TextBox
+    Friend WithEvents txtH1_11 As New TextBox
+    Friend WithEvents txtH1_16 As New TextBox
+    Friend WithEvents txtH1_20 As New TextBox
+    Friend WithEvents txtH1_24_year As New TextBox
+    Friend WithEvents txtH1_25_year As New TextBox
+    Friend WithEvents txtH1_26 As New TextBox
+    Friend WithEvents txtH1_26_year As New TextBox
+    Friend WithEvents txtH1_27 As New TextBox
+    Friend WithEvents txtH1_28 As New TextBox
+    Friend WithEvents txtH1_3 As New TextBox
+    Friend WithEvents txtH1_32 As New TextBox
+    Friend WithEvents txtH1_32_year As New TextBox
+    Friend WithEvents txtH1_33 As New TextBox
+    Friend WithEvents txtH1_33_year As New TextBox
+    Friend WithEvents txtH1_40 As New TextBox
+    Friend WithEvents txtH1_40_year As New TextBox
+    Friend WithEvents txtH1_41 As New TextBox
+    Friend WithEvents txtH1_41_year As New TextBox
+    Friend WithEvents txtH1_7 As New TextBox
+    Friend WithEvents txtI1_11 As New TextBox
+    Friend WithEvents txtI1_12 As New TextBox
+    Friend WithEvents txtI1_13 As New TextBox
+    Friend WithEvents txtI1_14 As New TextBox
+    Friend WithEvents txtI1_15 As New TextBox
+    Friend WithEvents txtI1_23 As New TextBox
+    Friend WithEvents txtI1_27 As New TextBox
+    Friend WithEvents txtI1_30 As New TextBox
+    Friend WithEvents txtI1_31 As New TextBox
+    Friend WithEvents txtI1_32 As New TextBox
+    Friend WithEvents txtI1_32_year As New TextBox
+    Friend WithEvents txtI1_33 As New TextBox
+    Friend WithEvents txtI1_33_year As New TextBox
+    Friend WithEvents txtI1_34 As New TextBox
+    Friend WithEvents txtI1_38 As New TextBox
+    Friend WithEvents txtI1_40 As New TextBox
+    Friend WithEvents txtI1_40_year As New TextBox
+    Friend WithEvents txtI1_41 As New TextBox
+    Friend WithEvents txtI1_41_year As New TextBox
+    Friend WithEvents txtI1_42 As New TextBox
+    Friend WithEvents txtJ1_6 As New TextBox
+    Friend WithEvents txtJ1_7 As New TextBox
+    Friend WithEvents txtJ1_8 As New TextBox
+    Friend WithEvents txtJ1_9 As New TextBox
+    Friend WithEvents txtK1_6 As New TextBox
+    Friend WithEvents txtK1_7 As New TextBox
+    Friend WithEvents txtK1_8 As New TextBox
+    Friend WithEvents txtK1_9 As New TextBox
+    Friend WithEvents txtL1_6 As New TextBox
+    Friend WithEvents txtL1_7 As New TextBox
+    Friend WithEvents txtL1_8 As New TextBox
+    Friend WithEvents txtL1_9 As New TextBox
+    Private valueColumn As Object
+End Class

@@ -1,0 +1,146 @@
+''' <summary>
+''' Set-up helpers that many screens call on themselves and on their lists and combos: list views
+''' shown as a grid, a screen centred or made an MDI child, combos filled with date formats.
+''' </summary>
+Public Module FormHelpers
+
+    ''' <summary>A list view shown as a grid of whole-row selectable rows.</summary>
+    Public Sub FormatListView(ByVal list As ListView)
+        list.View = View.Details
+        list.FullRowSelect = True
+        list.GridLines = True
+        list.HideSelection = False
+    End Sub
+
+    Public Sub SetListViewStyle(ByVal list As ListView)
+        FormatListView(list)
+    End Sub
+
+    ''' <summary>The screen placed in the middle of the working area (or of the MDI window for a child).</summary>
+    Public Sub CenterForm(ByVal frm As Form)
+        Dim area As Rectangle
+        If frm.MdiParent IsNot Nothing Then
+            area = frm.MdiParent.ClientRectangle
+        Else
+            area = Screen.FromControl(frm).WorkingArea
+        End If
+        frm.StartPosition = FormStartPosition.Manual
+        frm.Location = New Point(area.Left + Math.Max(0, (area.Width - frm.Width) \ 2), area.Top + Math.Max(0, (area.Height - frm.Height) \ 2))
+    End Sub
+
+    ''' <summary>The common set-up of an entry screen (Brasatia's FormUtil holds it).</summary>
+    Public Sub SetFormStyle(ByVal frm As Form)
+        Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+    End Sub
+
+    Public Sub ApplyFormStyle(ByVal frm As Form)
+        Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+    End Sub
+
+    Public Sub ApplyFormSettings(ByVal frm As Form)
+        Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+    End Sub
+
+    ''' <summary>The screen opened inside the MDI window.</summary>
+    Public Sub SetMdiChild(ByVal frm As Form)
+        If gg_MdiMain IsNot Nothing AndAlso Not frm.IsMdiContainer Then frm.MdiParent = gg_MdiMain
+    End Sub
+
+    ' Date patterns offered for the documents' dates.
+    Private ReadOnly DatePatterns As String() = {"dd/MM/yyyy", "dd-MM-yyyy", "dd.MM.yyyy", "dd MMM yyyy", "dd MMMM yyyy", "MMMM dd, yyyy", "MM/dd/yyyy", "yyyy-MM-dd"}
+
+    ''' <summary>Each pattern shown as today's date written in it; the pattern is the item's data.</summary>
+    Public Sub FillDateFormatCombo(ByVal cmb As Object)
+        cmb.Items.Clear()
+        cmb.ItemData.Clear()
+        For Each pattern As String In DatePatterns
+            cmb.Items.Add(Date.Today.ToString(pattern, Globalization.CultureInfo.InvariantCulture))
+            cmb.ItemData.Add(pattern)
+        Next
+    End Sub
+
+    ''' <summary>The value, or the default when it is missing or an empty text.</summary>
+    Public Function CheckNullValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+        Return CheckValue(value, defaultValue)
+    End Function
+
+End Module
+
+''' <summary>Names the AOC-4 screens call as Global_Renamed.X: the message caption and the company.</summary>
+Public NotInheritable Class Global_Renamed
+
+    Public Shared ReadOnly Property gMsgCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property gc_CompanyID As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+
+End Class
+
+''' <summary>
+''' The document window of the Word-automation screen: the board-meeting and minutes screens dock
+''' their panes in its DockPanel.
+''' </summary>
+Public NotInheritable Class vsm
+
+    Public Shared ReadOnly Property DockPanel As WeifenLuo.WinFormsUI.DockPanel
+        Get
+            If formCollection.frmWrdAutomation Is Nothing Then Return Nothing
+            Return formCollection.frmWrdAutomation.DockPanel1
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property GetMainForm As WeifenLuo.WinFormsUI.DockPanel
+        Get
+            Return DockPanel
+        End Get
+    End Property
+
+End Class
+
+Namespace Global
+
+    ''' <summary>
+    ''' Helpers that the share-capital and liquidator screens call as W23ACCommon.X: a data-row
+    ''' value by column, the company worked on, and the message-box text.
+    ''' </summary>
+    Public NotInheritable Class W23ACCommon
+
+        Public Shared objComFunc As New ComFunc()
+
+        ''' <summary>The company worked on, by which the MGT-7 data are kept.</summary>
+        Public Shared ReadOnly Property TennguoiSD As Integer
+            Get
+                Return NORROTIA.CLSCompny.c_CompId
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The row's value in the column; a missing row, column or value gives "" (or, when a type is
+        ''' named, that type's empty value). With convert set, the value is turned into the type named.
+        ''' </summary>
+        Public Shared Function getValidDataFromDataRow(ByVal row As DataRow, ByVal column As String, Optional ByVal convert As Boolean = False, Optional ByVal typeName As String = "String") As Object
+            Dim value As Object = Nothing
+            If row IsNot Nothing AndAlso row.Table.Columns.Contains(column) Then value = row(column)
+            If convert Then Return NORROTIA.CommonFunctions.Convert2Type(value, typeName)
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value
+        End Function
+
+        Public NotInheritable Class ComFunc
+            Public ReadOnly Property MessageBoxText As String
+                Get
+                    Return NORROTIA.M_APP_NAME
+                End Get
+            End Property
+        End Class
+
+    End Class
+
+End Namespace

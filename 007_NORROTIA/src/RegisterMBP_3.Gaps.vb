@@ -1,0 +1,48 @@
+' Members that the pieces of RegisterMBP_3 use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class RegisterMBP_3
+    Friend NotInheritable Class ClsMain
+        Public Shared user_id As Object
+        Public Shared ThseveDta_is_compl As Object
+        Public Shared TblTxt As Object
+        Public Shared FormatDate As Object
+        Public Shared smallRemid As Object
+        Public Shared addRemid As Object
+        Public Shared delTExt As Object
+        Public Shared addNotesText As Object
+        Public Shared MsganyRecordisdeleted As Object
+        Public Shared AkhtaEmsh As Object
+        Public Shared Do_Add_lineUp As Object
+        Public Shared Do_Add_lineDown As Object
+        Public Shared TyprInvalidColumnFomart As Object
+        Public Shared MustDateto As Object
+        Public Shared diposal_DateError As Object
+        Public Shared wrongDatecolum As Object
+    End Class
+    Friend NotInheritable Class ClsUtility
+        Public Shared Function CheckNull(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Function NullToString(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Function SetMdiParent(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Function CheckDateFomart(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Friend NotInheritable Class ClsValidation
+        Public Shared Function IsNumber(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Friend NotInheritable Class MForm
+        Public Shared frmMBP_3Excel As Object
+        Public Shared frm_main As Object
+    End Class
+    Friend NotInheritable Class W23ACS
+        Public Shared FldMBP_3_Columns As Object
+    End Class
+End Class

@@ -1,0 +1,171 @@
+' Members that the pieces of formAOC4 use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class formAOC4
+    Friend NotInheritable Class AOC
+        Public Shared Col2Major_Inc As Object
+        Public Shared Col_Start As Object
+        Public Shared Col1Major_Start As Object
+        Public Shared Col2Major_Start As Object
+        Public Shared Col_Nom As Object
+        Public Shared Col_Inc As Object
+        Public Shared Col1Major_Inc As Object
+    End Class
+    Private CBcaph7_1 As Object
+    Private CBcaph7_2 As Object
+    Private Sub CertBind()
+    End Sub
+    Private ColumnCodeName As Object
+    Private ColumnCodeName1 As Object
+    Private ColumnCodeName2 As Object
+    Private ColumnID As Object
+    Private Column_Value As Object
+    Private ComboBox2 As Object
+    Private DataTableName As Object
+    Private Sub DisplayData()
+    End Sub
+    Private Sub ExpenditureBind()
+    End Sub
+    Private Sub FillFormData()
+    End Sub
+    Private Sub FormatExcelRecords()
+    End Sub
+    Private Function GetLocalizedString(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Label482 As Object
+    Private Label612 As Object
+    Private Label675 As Object
+    Private Sub RefreshRecord()
+    End Sub
+    Private Sub SaveCertData()
+    End Sub
+    Private Sub SaveEspenditure()
+    End Sub
+    Private Sub SaveFormDataDetail()
+    End Sub
+    Private Sub SetHeaderSheet1(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Private Sub SetHeaderSheet2(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Private Sub SetHeaderSheet3(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Friend WithEvents TextBox276 As New TextBox
+    Friend WithEvents TextBox277 As New TextBox
+    Friend WithEvents TextBox278 As New TextBox
+    Friend WithEvents TextBox279 As New TextBox
+    Friend WithEvents TextBox280 As New TextBox
+    Friend WithEvents TextBox281 As New TextBox
+    Friend WithEvents TextBox282 As New TextBox
+    Friend WithEvents TextBox284 As New TextBox
+    Friend WithEvents TextBox285 As New TextBox
+    Friend WithEvents TextBox286 As New TextBox
+    Friend WithEvents TextBox290 As New TextBox
+    Friend WithEvents TextBox295 As New TextBox
+    Private _FB_8_LossAllowFC As Object
+    Private _ND_3_LossAllowFC As Object
+    Private Function checkSMKBalance() As Object
+        Return Nothing
+    End Function
+    Private Function checkSMKType() As Object
+        Return Nothing
+    End Function
+    Private Function checkTranDecimal() As Object
+        Return Nothing
+    End Function
+    Private Function checkingForm() As Object
+        Return Nothing
+    End Function
+    Private classMessage As Object
+    Private colAOCAmount As Object
+    Private colAOCAmountPrev As Object
+    Private colAOCBagianID As Object
+    Private colAOCCode As Object
+    Private colAOCDescl As Object
+    Private colAOCNote As Object
+    Private colAOCParentID As Object
+    Private colAOCRef As Object
+    Private colAOCStatus As Object
+    Private colLastperiodBegDate As Object
+    Private colLastperiodEndDate As Object
+    Private colLastperiodNo As Object
+    Private colorCode As Object
+    Private colorDesc2 As Object
+    Private colorDescl As Object
+    Private colorID As Object
+    Private colorParentID As Object
+    Private csDefDateFormat As Object
+    Private csFldID As Object
+    Private csFldNumber As Object
+    Private csFldString As Object
+    Private gAccTypeAltAccount As Object
+    Private gfLN As Object
+    Private Function isValidString(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private label477 As Object
+    Private label478 As Object
+    Private label479 As Object
+    Private label480 As Object
+    Private label481 As Object
+    Private label484 As Object
+    Private label485 As Object
+    Private label486 As Object
+    Private label487 As Object
+    Private label488 As Object
+    Private label493 As Object
+    Private label494 As Object
+    Private label495 As Object
+    Friend WithEvents lblAmount As New Label
+    Friend WithEvents lblValue As New Label
+    Friend WithEvents lblYear1 As New Label
+    Friend WithEvents lblYear2 As New Label
+    Friend WithEvents lblYear3 As New Label
+    Private opLeaseAgreement1 As Object
+    Private opLeaseAgreement10 As Object
+    Private opLeaseAgreement2 As Object
+    Private opLeaseAgreement9 As Object
+    Private tnRecords As Object
+    Private tnRecordsKeu As Object
+    Private tnRecordsKeus As Object
+    Private tpBukBu As Object
+    Private tpBukBu2 As Object
+    Private tpBukBu3 As Object
+    Private tpSummary As Object
+    Friend WithEvents txtAmount1 As New TextBox
+    Friend WithEvents txtAmount2 As New TextBox
+    Friend WithEvents txtAmount3 As New TextBox
+    Friend WithEvents txtValue1 As New TextBox
+    Friend WithEvents txtValue2 As New TextBox
+    Friend WithEvents txtValue3 As New TextBox
+    Private wbConfirmDeletion As Object
+    Private wbDPNMitraTak As Object
+    Private wbDef As Object
+    Private wbDefS As Object
+    Private wbDefSem As Object
+    Private wbDefSix As Object
+    Private wbFlag As Object
+    Private wbIDR As Object
+    Private wbIdxOne As Object
+    Private wbInfo As Object
+    Private wbJmlPinjDgBnkTak As Object
+    Private wbKodePBKTakSsI As Object
+    Private wbNmBnkTak As Object
+    Private wbNon As Object
+    Private wbNotChecked As Object
+    Private wbOne As Object
+    Private wbOneFive As Object
+    Private wbOneOne As Object
+    Private wbOneTwo As Object
+    Private wbPlsChkSMKAkhirTab_1_1 As Object
+    Private wbSMKDefault As Object
+    Private wbSaldoAwKTakSsI As Object
+    Private wbUSD As Object
+    Private wbVal As Object
+    Private wbdatadellmsg As Object
+    Private wbdef As Object
+    Private wbplschkDtlAgustB1 As Object
+    Private wbstk_country As Object
+    Private Function xFld(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+End Class

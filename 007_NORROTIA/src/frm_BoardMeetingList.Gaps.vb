@@ -1,0 +1,16 @@
+' Members that the pieces of frm_BoardMeetingList use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_BoardMeetingList
+    Friend NotInheritable Class CF
+        Public Shared Function getDb(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared Function IfNull(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private p_MsgTitle As Object
+    Private p_Userlogin As Object
+    Private p_frmBoardMeeting As frm_BoardMeeting
+    Private p_frmmain As Object
+End Class

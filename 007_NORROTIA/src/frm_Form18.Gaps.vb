@@ -1,0 +1,204 @@
+' Members that the pieces of frm_Form18 use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_Form18
+    Private Sub CenterTheForm(ByVal p1 As Object)
+    End Sub
+    Private Function CheckField(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class ConstantsXbrl
+        Public Shared Table_CompanyMaster_Roc As Object
+        Public Shared RowIndex_First As Object
+        Public Shared Column_CompanyMaster_Roc_Roc_Co_Regn_No As Object
+        Public Shared Table_CompanyMaster_value1 As Object
+        Public Shared Column_CompanyMaster_Address_ID As Object
+        Public Shared Column_IntegerField As Object
+        Public Shared Column_CompanyMaster_Pin As Object
+        Public Shared Column_StringField As Object
+        Public Shared Column_CompanyMaster_Roc_Roc_Code As Object
+        Public Shared State_MultiRoc1 As Object
+        Public Shared State_MultiRoc2 As Object
+        Public Shared State_MultiRoc3 As Object
+        Public Shared State_MultiRoc4 As Object
+        Public Shared State_MultiRoc5 As Object
+        Public Shared State_MultiRoc6 As Object
+        Public Shared Table_Form66_Roc As Object
+        Public Shared Column_Form66_Roc_Roc_Co_Regn_No As Object
+        Public Shared Column_Form66_Roc_Roc_Name As Object
+        Public Shared Column_CompanyMaster_Roc_Roc_Other As Object
+        Public Shared Table_USERS As Object
+        Public Shared Column_Users_Name1 As Object
+        Public Shared Column_Users_Name2 As Object
+        Public Shared Column_Users_Name3 As Object
+        Public Shared Column_Users_User_ID As Object
+        Public Shared Table_Designation_Master As Object
+        Public Shared Column_Designation_Desig_Name As Object
+        Public Shared Column_Designation_Designation_ID As Object
+        Public Shared KeyCode_Esc As Object
+        Public Shared Column_Form66_Roc_Address_ID As Object
+        Public Shared Single As Object
+        Public Shared RecordNotFound66_OneRoc As Object
+        Public Shared MasterCode_CompanyMas_Add As Object
+    End Class
+    Private Function Descr_tipo_a(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function Descr_tipo_b(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function Descr_tipo_c(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function Descr_tipo_d(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Sub Form18Conditions()
+    End Sub
+    Friend NotInheritable Class FormRef
+        Public Shared FrmCompanyMas As Object
+    End Class
+    Private Forma_Gium As Object
+    Private Forma_pmt As Object
+    Friend NotInheritable Class GCPE
+        Public Shared HostComCode As Object
+        Public Shared Function GetDataNatureID(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+        Public Shared DialogTitle_Error As Object
+    End Class
+    Private Sub GetMonth(ByVal p1 As Object)
+    End Sub
+    Private Function IsFormValid() As Object
+        Return Nothing
+    End Function
+    Private Lg_cf2 As Object
+    Private Function StrDir(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+    Private Tp_ACO As Object
+    Private Tp_com_niente As Object
+    Friend NotInheritable Class UserBLL
+        Public Shared Function Vuseregn18(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private WebCmbMonth As Object
+    Private WebCmbState1 As Object
+    Private X_Un As Object
+    Private Function X_cerca_par_ind(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private X_combo_value As Object
+    Private _Form18_Roc_Co_Regn_No As String
+    Private _Form18_Roc_State As Object
+    Private _ds_Designation As Object
+    Private _ds_Form66_Roc As Object
+    Private _ds_User As Object
+    Private Function a_p(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private cb5301130 As Object
+    Friend WithEvents cbo4001120 As New ComboBox
+    Friend WithEvents cbo430111737 As New ComboBox
+    Friend WithEvents cbo4301125 As New ComboBox
+    Friend WithEvents cbo4301171 As New ComboBox
+    Friend WithEvents cbo4301180 As New ComboBox
+    Friend WithEvents cbo4301232138 As New ComboBox
+    Private cboreg00124 As Object
+    Private d_lab_cod As Object
+    Friend WithEvents d_lab_txt As New TextBox
+    Private d_lab_value As Object
+    Private Sub hqb(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub hqc(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub hqd(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private ic_1 As Object
+    Private ic_2 As Object
+    Friend WithEvents lb_006 As New Label
+    Friend WithEvents lb_007 As New Label
+    Friend WithEvents lb_008 As New Label
+    Friend WithEvents lb_009_1 As New Label
+    Friend WithEvents lb_010 As New Label
+    Friend WithEvents lb_011 As New Label
+    Friend WithEvents lb_012 As New Label
+    Friend WithEvents lb_013 As New Label
+    Friend WithEvents lb_014 As New Label
+    Friend WithEvents lb_015 As New Label
+    Friend WithEvents lb_016 As New Label
+    Friend WithEvents lb_017 As New Label
+    Friend WithEvents lb_018 As New Label
+    Friend WithEvents lb_019 As New Label
+    Friend WithEvents lb_020 As New Label
+    Friend WithEvents lb_021 As New Label
+    Friend WithEvents lb_022 As New Label
+    Friend WithEvents lb_023 As New Label
+    Friend WithEvents lb_024 As New Label
+    Friend WithEvents lb_025 As New Label
+    Friend WithEvents lb_026 As New Label
+    Friend WithEvents lb_027 As New Label
+    Friend WithEvents lb_028 As New Label
+    Friend WithEvents lb_029 As New Label
+    Friend WithEvents lb_030 As New Label
+    Friend WithEvents lb_031 As New Label
+    Friend WithEvents lb_032 As New Label
+    Friend WithEvents lb_033 As New Label
+    Friend WithEvents lb_057 As New Label
+    Friend WithEvents lb_248 As New Label
+    Private msg_cap As Object
+    Private n_int As Object
+    Private nnc_int As Object
+    Private no_int As Object
+    Private obj_det_al As Object
+    Private obj_det_pr As Object
+    Private obj_ut As Object
+    Private pnc_int As Object
+    Friend WithEvents rb400702 As New RadioButton
+    Friend WithEvents rb400704 As New RadioButton
+    Friend WithEvents rb400706 As New RadioButton
+    Friend WithEvents rb400708 As New RadioButton
+    Friend WithEvents rb400804 As New RadioButton
+    Friend WithEvents rb400806 As New RadioButton
+    Friend WithEvents rb400808 As New RadioButton
+    Friend WithEvents rb400810 As New RadioButton
+    Friend WithEvents rb400812 As New RadioButton
+    Friend WithEvents rb_010 As New RadioButton
+    Friend WithEvents rb_058 As New RadioButton
+    Friend WithEvents rb_059 As New RadioButton
+    Friend WithEvents rb_060 As New RadioButton
+    Friend WithEvents rb_061 As New RadioButton
+    Friend WithEvents rb_249 As New RadioButton
+    Friend WithEvents rb_250 As New RadioButton
+    Friend WithEvents rb_251 As New RadioButton
+    Private rbt4301 As Object
+    Private rbt5301 As Object
+    Private Sub setLastDisplayData()
+    End Sub
+    Private si_int As Object
+    Private tp_num As Object
+    Private tp_str As Object
+    Friend WithEvents txt4301110 As New TextBox
+    Friend WithEvents txt4301111 As New TextBox
+    Friend WithEvents txt4301122 As New TextBox
+    Friend WithEvents txt4301140 As New TextBox
+    Friend WithEvents txt4301185 As New TextBox
+    Friend WithEvents txt5301141 As New TextBox
+    Friend WithEvents txt5301142 As New TextBox
+    Friend WithEvents txt_023 As New TextBox
+    Friend WithEvents txt_024 As New TextBox
+    Friend WithEvents txtreg00102 As New TextBox
+    Friend WithEvents txtreg00102a As New TextBox
+    Friend WithEvents txtreg00102b As New TextBox
+    Friend WithEvents txtreg00119 As New TextBox
+    Friend WithEvents txtreg00120 As New TextBox
+    Friend WithEvents txtreg00121 As New TextBox
+    Friend WithEvents txtreg00141 As New TextBox
+    Private w23acBook As Object
+    Private w23aceparamcls As Object
+    Private x_CRMI As Object
+    Private x_CRPL As Object
+    Private x_NER As Object
+    Private x_vero As Object
+    Private x_vuoto As Object
+End Class

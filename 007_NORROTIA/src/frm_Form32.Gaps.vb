@@ -1,0 +1,147 @@
+' Members that the pieces of frm_Form32 use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_Form32
+    Private ALL_DOC_ As Object
+    Private Sub Centered()
+    End Sub
+    Private Function CheckInput() As Object
+        Return Nothing
+    End Function
+    Private Dataset_Cbo As Object
+    Private Sub DisplayData(ByVal p1 As Object)
+    End Sub
+    Friend NotInheritable Class EMSG
+        Public Shared Exe0028 As Object
+        Public Shared Exe0029 As Object
+        Public Shared Exe0046 As Object
+        Public Shared Exe0030 As Object
+        Public Shared Exe0050 As Object
+        Public Shared Exe0052 As Object
+        Public Shared Exe0053 As Object
+        Public Shared Exe0057 As Object
+        Public Shared Exe0058 As Object
+        Public Shared Exe0059 As Object
+        Public Shared Information10 As Object
+        Public Shared Exe0002 As Object
+    End Class
+    Private Function ErrorMsg(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private FRS_Date As Object
+    Private Sub Form32_AddDirsList()
+    End Sub
+    Private GetCol_G05_Name As Object
+    Private IS_RADIO_CHECKED_G05 As Object
+    Private IS_RADIO_CHECKED_G05_AMEND As Object
+    Private Sub Load_DataMaster(ByVal p1 As Object)
+    End Sub
+    Private Sub Load_RadioHTML()
+    End Sub
+    Private MIN_Com As Object
+    Private PRETEST_ As Object
+    Private PRTOPTION_GW05 As Object
+    Private PRTOPTION_GW05_AMEND As Object
+    Private REc_Successfully_Saved As System.Windows.Forms.DialogResult
+    Private Sub SetGridText()
+    End Sub
+    Private Function StrNameToString(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private T_Form32 As Object
+    Private T_Form32_Dir As Object
+    Private T_Form32_OthrEntities As Object
+    Private TableComboUser As Object
+    Private WW_UserName As Object
+    Private c_FYear As Object
+    Private c_Flag_C1 As Object
+    Private c_Flag_C2 As Object
+    Private c_Flag_C3 As Object
+    Private c_Flag_C4 As Object
+    Private c_Flag_C5 As Object
+    Private c_Flag_C6 As Object
+    Private c_Flag_C7 As Object
+    Private c_Flag_N1 As Object
+    Private c_Flag_N10 As Object
+    Private c_Flag_N11 As Object
+    Private c_Flag_N12 As Object
+    Private c_Flag_N13 As Object
+    Private c_Flag_N14 As Object
+    Private c_Flag_N15 As Object
+    Private c_Flag_N16 As Object
+    Private c_Flag_N17 As Object
+    Private c_Flag_N18 As Object
+    Private c_Flag_N19 As Object
+    Private c_Flag_N2 As Object
+    Private c_Flag_N20 As Object
+    Private c_Flag_N21 As Object
+    Private c_Flag_N22 As Object
+    Private c_Flag_N23 As Object
+    Private c_Flag_N24 As Object
+    Private c_Flag_N25 As Object
+    Private c_Flag_N26 As Object
+    Private c_Flag_N3 As Object
+    Private c_Flag_N4 As Object
+    Private c_Flag_N5 As Object
+    Private c_Flag_N6 As Object
+    Private c_Flag_N7 As Object
+    Private c_Flag_N9 As Object
+    Private c_Form32_DirDtls_ID As Object
+    Private c_Form32_ID As Object
+    Private c_FrmType As Object
+    Private Function cmn(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private colFile As Object
+    Private colHdr_Dirsdetails_ADCDCIC As Object
+    Private colHdr_Dirsdetails_AltDirDIN As Object
+    Private colHdr_Dirsdetails_AlternateDir As Object
+    Private colHdr_Dirsdetails_AppointDin As Object
+    Private colHdr_Dirsdetails_AuthorisedCapitalHidden As Object
+    Private colHdr_Dirsdetails_CIOM As Object
+    Private colHdr_Dirsdetails_Category As Object
+    Private colHdr_Dirsdetails_CessationDate As Object
+    Private colHdr_Dirsdetails_Chairman As Object
+    Private colHdr_Dirsdetails_Check As Object
+    Private colHdr_Dirsdetails_DIN As Object
+    Private colHdr_Dirsdetails_DOA As Object
+    Private colHdr_Dirsdetails_Designation As Object
+    Private colHdr_Dirsdetails_EmailId As Object
+    Private colHdr_Dirsdetails_ID As Object
+    Private colHdr_Dirsdetails_ManagingWholeTimeDir As Object
+    Private colHdr_Dirsdetails_Name As Object
+    Private colHdr_Dirsdetails_NewCategory As Object
+    Private colHdr_Dirsdetails_NomineeDir As Object
+    Private colHdr_Dirsdetails_NonExecDir As Object
+    Private colHdr_Dirsdetails_PAN As Object
+    Private colHdr_Dirsdetails_RateRemuneration As Object
+    Private colHdr_Dirsdetails_ReasonForCessation As Object
+    Private Sub enableall()
+    End Sub
+    Private gCompID As Object
+    Private Sub init_Datagridview()
+    End Sub
+    Private Sub init_text()
+    End Sub
+    Private pintYear_Name As Object
+    Private pint_Form32_ID As Object
+    Private plst_DelData As Object
+    Private result As System.Windows.Forms.DialogResult
+    Private s_F12_DATE_FORMAT As Object
+    Private s_F12_NAME10 As Object
+    Private s_F12_NAME11 As Object
+    Private s_F12_NAME3 As Object
+    Private s_F12_NAME4 As Object
+    Private s_F12_NAME5 As Object
+    Private s_F12_NAME6 As Object
+    Private s_F12_NAME7 As Object
+    Private s_F12_NAME8 As Object
+    Private s_F12_NAME9 As Object
+    Private s_F12_STATUS As Object
+    Private s_MODULE12 As Object
+    Private s_NULL_DEC As Object
+    Private s_NULL_NUM As Object
+    Private s_NULL_STR As Object
+    Private s_ZERO As Object
+    Private strError_Name As Object
+    Private sw23a As Object
+End Class
