@@ -12,7 +12,7 @@ Imports Brasatia.Utilities
 ''' DeleteRec removes one director by ID. Every remote call runs inside the same retry-or-exit loop,
 ''' driven by the shared msgresult field.
 ''' </summary>
-Public Class DirectorMaster
+Partial Public Class DirectorMaster
     Inherits bll_UtilFunction
 
     ''' <summary>

@@ -17,7 +17,7 @@ Partial Class frm_ExcelOptions
         Return Nothing
     End Function
     Friend NotInheritable Class XCelApp
-        Public Const xlsApp As String = ""
-        Public Const xlsApp_Before As String = ""
+        Public Shared xlsApp As Object
+        Public Shared xlsApp_Before As Object
     End Class
 End Class

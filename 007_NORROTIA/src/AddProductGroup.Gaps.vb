@@ -4,12 +4,22 @@ Partial Class AddProductGroup
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend NotInheritable Class UserImForm
-        Public Shared UserApplicationInfo As Object
+        Public NotInheritable Class UserApplicationInfo
+            Public Shared getApplicationName As Object
+        End Class
     End Class
     Friend NotInheritable Class TblLst
-        Public Shared ListViewManager As Object
+        Public NotInheritable Class ListViewManager
+            Public Shared Function List(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend NotInheritable Class FormCtrl
-        Public Shared FormControl As Object
+        Public NotInheritable Class FormControl
+            Public Shared Function FormSetting(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
 End Class

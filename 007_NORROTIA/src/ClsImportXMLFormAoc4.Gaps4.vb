@@ -17,18 +17,26 @@ Partial Class ClsImportXMLFormAoc4
     Friend Function aazb(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Public Function castDecimalIcewil(ByVal arg1 As Object) As Object
-        Return Nothing
+    Public Function castDecimalIcewil(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDec(Val(CStr(value).Replace(",", "")))
     End Function
-    Friend Function CharKlart(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As Object
-        Return Nothing
+    Friend Function CharKlart(ByVal value As Object, Optional ByVal format As Object = Nothing) As Object
+        ' One argument: the value as trimmed text. With "YYYY": the year of a date, or of a text
+        ' that starts with four digits.
+        Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value).Trim)
+        If format Is Nothing Then Return text
+        If CStr(format).ToUpper = "YYYY" Then
+            If IsDate(text) AndAlso text.Length > 4 Then Return CDate(text).Year
+            Return CInt(Val(Left(text, 4)))
+        End If
+        Return text
     End Function
-    Friend Function CheckSingleQuote(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function CheckSingleQuote(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return CStr(text).Replace("'", "''")
     End Function
-    Friend NotInheritable Class CompanyLimitedByGuareeComCat
-        Public Const ToLower As String = ""
-    End Class
+    Friend Const CompanyLimitedByGuareeComCat As String = ""
     Friend NotInheritable Class Configurations
         Public Const machineName As String = ""
     End Class
@@ -39,8 +47,9 @@ Partial Class ClsImportXMLFormAoc4
         Return Nothing
     End Function
     Friend convalyesNo As Object
-    Friend Function CopyRocFile(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function CopyRocFile(ByVal sourcePath As Object, ByVal targetPath As Object) As Boolean
+        System.IO.File.Copy(CStr(sourcePath), CStr(targetPath), True)
+        Return True
     End Function
     Friend NotInheritable Class FeildNames
         Public Const Code As String = "Code"
@@ -69,8 +78,12 @@ Partial Class ClsImportXMLFormAoc4
     End Sub
     Friend Sub funEnd()
     End Sub
-    Friend Function fungetValueFrmXml(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function fungetValueFrmXml(ByVal tagName As Object) As String
+        ' The text of the first element of that name in the ROCapproval part; "" when it has none.
+        If xmlRocApproval Is Nothing Then Return ""
+        Dim nodes As System.Xml.XmlNodeList = xmlRocApproval.GetElementsByTagName(CStr(tagName))
+        If nodes.Count = 0 Then Return ""
+        Return nodes.Item(0).InnerText
     End Function
     Friend Sub FunLoadMasterData()
     End Sub
@@ -114,8 +127,12 @@ Partial Class ClsImportXMLFormAoc4
         Public Const compClass2 As String = ""
         Public Const compClass3 As String = ""
     End Class
-    Friend Function GetContentByTagName(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function GetContentByTagName(ByVal tagName As Object) As String
+        ' The text of the first element of that name in the ROCapproval part; "" when it has none.
+        If xmlRocApproval Is Nothing Then Return ""
+        Dim nodes As System.Xml.XmlNodeList = xmlRocApproval.GetElementsByTagName(CStr(tagName))
+        If nodes.Count = 0 Then Return ""
+        Return nodes.Item(0).InnerText
     End Function
     Friend Function GetStateByCode(ByVal arg1 As Object) As Object
         Return Nothing
@@ -123,36 +140,46 @@ Partial Class ClsImportXMLFormAoc4
     Friend Function GetStateId(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Function getValue(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function getValue(ByVal tagName As Object) As String
+        ' The text of the first element of that name in the ROCapproval part; "" when it has none.
+        If xmlRocApproval Is Nothing Then Return ""
+        Dim nodes As System.Xml.XmlNodeList = xmlRocApproval.GetElementsByTagName(CStr(tagName))
+        If nodes.Count = 0 Then Return ""
+        Return nodes.Item(0).InnerText
     End Function
-    Friend Const GlobalErrorHeading As String = ""
-    Friend GlobalFinancialYear As Object
-    Friend GlobalTmpCompId As Object
-    Friend NotInheritable Class GovtCompanyCat
-        Public Const ToLower As String = ""
-    End Class
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property GlobalErrorHeading As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    ' The financial year worked on.
+    Friend ReadOnly Property GlobalFinancialYear As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
+    ' The company the user works on.
+    Friend ReadOnly Property GlobalTmpCompId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Friend Const GovtCompanyCat As String = ""
     Friend IndiaId As Object
     Friend IndianCompany As Object
-    Friend NotInheritable Class LimitedComCat
-        Public Const ToLower As String = ""
-    End Class
-    Friend NotInheritable Class NonGovtAssociateCat
-        Public Const ToLower As String = ""
-    End Class
+    Friend Const LimitedComCat As String = ""
+    Friend Const NonGovtAssociateCat As String = ""
     Friend Const NonGovtCompanyCat As String = ""
-    Friend NotInheritable Class NonGovtSubsidaiaryCat
-        Public Const ToLower As String = ""
-    End Class
+    Friend Const NonGovtSubsidaiaryCat As String = ""
     Friend OutsideIndiaStateId As Object
     Friend Const RegClosedCmp As String = ""
     Friend Const RegOpenCmp As String = ""
-    Friend Function ReplaceCharIllegalXML(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function ReplaceCharIllegalXML(ByVal text As Object, Optional ByVal dataType As Object = Nothing) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return New String(CStr(text).Where(Function(ch) Not Char.IsControl(ch)).ToArray()).Trim
     End Function
-    Friend NotInheritable Class Subsidiarycat
-        Public Const ToLower As String = ""
-    End Class
+    Friend Const Subsidiarycat As String = ""
     Friend Const Tag_Sec_Director_DIN_1 As String = ""
     Friend Const Tag_Sec_Director_DinPan_1 As String = ""
     Friend Const Tag_Sec_Director_DirectorName As String = ""
@@ -182,7 +209,5 @@ Partial Class ClsImportXMLFormAoc4
         Public Const Form18Roc As String = "Form18Roc"
         Public Const LinkMasterAOC4 As String = "LinkMasterAOC4"
     End Class
-    Friend NotInheritable Class UnlimitedComCat
-        Public Const ToLower As String = ""
-    End Class
+    Friend Const UnlimitedComCat As String = ""
 End Class

@@ -30,7 +30,12 @@ Partial Class ClsPrintRtf
             Return ""
         End Function
     End Class
-    Friend str_GenMsgTitle As Object
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property str_GenMsgTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Const Sup_17_Director_Pretext As String = ""
     Friend wqstr_CmpName As Object
 End Class

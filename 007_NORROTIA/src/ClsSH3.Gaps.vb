@@ -10,7 +10,12 @@ Partial Class ClsSh3
     Friend Function ListFieldInNode(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Const msgcaption As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property msgcaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Sub ReplaceBookmark(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
     End Sub
 End Class

@@ -2,8 +2,8 @@
 Partial Class DebenturesTransfer
     Friend Sub CallTrafficDirection(ByVal arg1 As Object)
     End Sub
-    Friend Function IsValidString(ByVal arg1 As Object) As Boolean
-        Return False
+    Friend Function IsValidString(ByVal text As Object) As Boolean
+        Return Not (text Is Nothing OrElse IsDBNull(text)) AndAlso CStr(text).Trim.Length > 0
     End Function
     Friend Sub SetValueWorkbook(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
     End Sub

@@ -38,12 +38,14 @@ Partial Class DirectorMasterAddidtionldetails
         Public Shared CompanyName As Object
     End Class
     Friend odv As Object
+    Friend odu As Object
     Friend NotInheritable Class objsession
         Public Shared CompanyUID As Object
         Public Shared MessageCaption As Object
     End Class
     Friend odt As Object
-    Friend odr As Object
+    Friend odr As W23ACBLL.Certificate_Master_BLL
+    Friend odq As W23ACBLL.DirectorMaster
     Friend NotInheritable Class chkWether
         Public Shared Checked As Object
     End Class
@@ -54,7 +56,6 @@ Partial Class DirectorMasterAddidtionldetails
     Friend NotInheritable Class clsGlobalVariables
         Public Shared L_strServerName As Object
     End Class
-    Friend ods As Object
     Friend Function Validvarid(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
@@ -74,5 +75,4 @@ Partial Class DirectorMasterAddidtionldetails
     Friend vUId As Object
     Friend Sub SaveGeneratedXml(ParamArray args() As Object)
     End Sub
-    Friend odz As Object
 End Class

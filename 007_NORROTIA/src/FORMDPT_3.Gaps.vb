@@ -13,14 +13,17 @@ Partial Class FORMDPT_3
         Public Const TIGA As String = ""
         Public Const ZERO As String = ""
     End Class
-    Friend Function CTrimDecimal(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CTrimDecimal(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDec(Val(CStr(value).Replace(",", "")))
     End Function
-    Friend Function CTrimInt(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CTrimInt(ByVal value As Object) As Integer
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(Val(CStr(value).Replace(",", "")))
     End Function
-    Friend Function CTrimLong(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CTrimLong(ByVal value As Object) As Long
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CLng(Val(CStr(value).Replace(",", "")))
     End Function
     Friend WithEvents dtpDPT_02 As New DateTimePicker
     Friend WithEvents dtpDPT_03 As New DateTimePicker

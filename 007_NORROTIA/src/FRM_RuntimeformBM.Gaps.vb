@@ -14,4 +14,8 @@ Partial Class frm_RuntimeformBM
             Return ""
         End Function
     End Class
+    Public boolflagconfirm As Boolean
+    Public ControlHash As New Hashtable
+    Public myHash As New Hashtable
+    Public WithEvents tbDoc4 As New TabPage
 End Class

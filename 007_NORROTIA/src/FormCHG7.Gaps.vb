@@ -1,7 +1,10 @@
 ' Members that the pieces of FormCHG7 use and no piece declares, written from their callers.
 Partial Class FormCHG7
     Friend NotInheritable Class WindowsUtil2008
-        Public Shared classfontname As Object
+        Public NotInheritable Class classfontname
+            Public Shared font_Name As String = System.Drawing.SystemFonts.DefaultFont.Name
+            Public Shared font_size As Single = System.Drawing.SystemFonts.DefaultFont.Size
+        End Class
     End Class
     Friend NotInheritable Class Util23AC
         Public Shared formatshortdate As Object
@@ -11,7 +14,9 @@ Partial Class FormCHG7
         Public Shared setForm As Object
     End Class
     Friend NotInheritable Class BusinessEntities
-        Public Shared Classes As Object
+        Public NotInheritable Class Classes
+            Public Shared Formularfj As Object
+        End Class
     End Class
     Friend NotInheritable Class DataCl
         Public Shared G_title As Object

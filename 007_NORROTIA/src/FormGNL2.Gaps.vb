@@ -7,5 +7,6 @@ Partial Class frm_FormGNL2
     Private Function getval(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object) As Object
         Return Nothing
     End Function
-    Private jobSelectSub As Object
+    Private Sub jobSelectSub()
+    End Sub
 End Class

@@ -55,16 +55,25 @@ Partial Class FormINC29Capitalstruct
     Private TABLE_NAME As Object
     Private TextBanyaknyaSahamDisetor As Object
     Private TextNominalSahamDisetor As Object
-    Friend WithEvents WebTextBox12 As New WebTextBox
-    Friend WithEvents WebTextBox2 As New WebTextBox
-    Friend WithEvents WebTextBox28 As New WebTextBox
-    Friend WithEvents WebTextBox29 As New WebTextBox
-    Friend WithEvents WebTextBox3 As New WebTextBox
-    Friend WithEvents WebTextBox7 As New WebTextBox
-    Friend WithEvents WebTextBox8 As New WebTextBox
+    Friend WithEvents WebTextBox12 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox2 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox28 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox29 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox3 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox7 As New WebControl.WebTextBox
+    Friend WithEvents WebTextBox8 As New WebControl.WebTextBox
     Private _initiator As Object
     Private Sub rnq()
     End Sub
     Private Sub rnu()
+    End Sub
+End Class
+Partial Class FormINC29Capitalstruct
+    ' rnp binds each cell: a row label (and a column label) with the box that holds the value.
+    Private Sub rnn(ByVal mlabel As Label, ByVal mtext As TextBox)
+        BindData(mlabel, mtext)
+    End Sub
+    Private Sub rnn(ByVal mlabel As Label, ByVal mlabel1 As Label, ByVal mtext As TextBox)
+        BindData(mlabel, mlabel1, mtext)
     End Sub
 End Class

@@ -196,3 +196,6 @@ Partial Class FormINC29Nomnation
     Friend WithEvents txt_Field7 As New TextBox
     Friend WithEvents txt_phhhhh As New TextBox
 End Class
+Partial Class FormINC29Nomnation
+    Private Delegate Sub dlgMyDataBinding()
+End Class

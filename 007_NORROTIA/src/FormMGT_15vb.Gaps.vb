@@ -19,15 +19,6 @@ Partial Class FormMGT_15vb
     Private Function RegNull(ByVal p1 As Object) As Object
         Return Nothing
     End Function
-    Friend NotInheritable Class UtilHelper
-        Public Shared Function Combinedate(ParamArray args() As Object) As Object
-            Return Nothing
-        End Function
-        Public Shared Dateformatarea As Object
-        Public Shared Function LocalizeControl(ParamArray args() As Object) As Object
-            Return Nothing
-        End Function
-    End Class
     Private knCoId As Object
     Private knTemp As Object
     Private knfinid As Object

@@ -2,11 +2,7 @@
 Partial Class FrmDirectorList
     Friend strMsgTitle As Object
     Friend strCorNo As Object
-    Friend NotInheritable Class FrmOBOmaster
-        Public Shared Function GetDirecotList(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-    End Class
+    Friend FrmOBOmaster As Object
     Friend Function GetDistrictCode(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function

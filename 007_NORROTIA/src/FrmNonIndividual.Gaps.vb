@@ -62,7 +62,9 @@ Partial Class FrmNonIndividual
     Friend Sub NonIndUpdate(ParamArray args() As Object)
     End Sub
     Friend NotInheritable Class objvariables
-        Public Shared AppMode As Object
+        Public NotInheritable Class AppMode
+            Public Shared FilingMode As Object
+        End Class
     End Class
     Friend Sub FillSubgrid(ParamArray args() As Object)
     End Sub

@@ -75,3 +75,9 @@ Partial Class Frm_AuditorMaster
         Return Nothing
     End Function
 End Class
+Partial Class Frm_AuditorMaster
+    ''' <summary>The auditor list window opened from the master.</summary>
+    Friend Class frm_AuditorList
+        Inherits Form
+    End Class
+End Class

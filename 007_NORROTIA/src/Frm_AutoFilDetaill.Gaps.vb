@@ -4,16 +4,8 @@ Partial Class Frm_AutoFilDetaill
     Friend NotInheritable Class VariableConstant
         Public Shared OpentypeIsInsert As Object
     End Class
-    Friend NotInheritable Class GL_MainMenu
-        Public Shared Function LoadSettings(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-    End Class
-    Friend NotInheritable Class GL_LblParentMenu
-        Public Shared Function LoadSettings(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-    End Class
+    Friend GL_MainMenu As Object
+    Friend GL_LblParentMenu As Object
     Friend NotInheritable Class ActionCombo
         Public Shared _Save As Object
     End Class

@@ -3,7 +3,4 @@ Partial Class Frm_Changepassword
     Friend NotInheritable Class Program
         Public Shared glbmsg As Object
     End Class
-    Friend Sub admin_Pwd(ParamArray args() As Object)
-    End Sub
-    Friend Pwd As Object
 End Class

@@ -1,7 +1,10 @@
 ' Members that the pieces of Frm_CompanyMas use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class Frm_CompanyMas
-    Friend WithEvents BrasatiaConstants As New CheckBox
+    Friend NotInheritable Class BrasatiaConstants
+        Public Const Checked As Boolean = True
+        Public Const Unchecked As Boolean = False
+    End Class
     Private Function CDA(ByVal p1 As Object, ByVal p2 As Object) As Object
         Return Nothing
     End Function
@@ -12,6 +15,28 @@ Partial Class Frm_CompanyMas
         Public Shared Function ToText(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+    End Class
+    Friend NotInheritable Class Tb_OrgAD
+        Public Const Add_Name As String = "Add_Name"
+        Public Const Off_Mail As String = "Off_Mail"
+    End Class
+    Friend NotInheritable Class Tb_OrgDIR
+        Public Const Dsc_Other As String = "Dsc_Other"
+        Public Const Dsc_Tot As String = "Dsc_Tot"
+        Public Const Dsc_Type As String = "Dsc_Type"
+        Public Const Telno As String = "Telno"
+        Public Const den_part As String = "den_part"
+        Public Const fin_add As String = "fin_add"
+        Public Const fin_des As String = "fin_des"
+        Public Const fin_email As String = "fin_email"
+        Public Const fin_name As String = "fin_name"
+        Public Const fin_pan As String = "fin_pan"
+    End Class
+    Friend NotInheritable Class Tb_OrgX
+        Public Const Add_Name As String = "Add_Name"
+        Public Const Enum_Index As String = "Enum_Index"
+        Public Const Org_Id As String = "Org_Id"
+        Public Const Org_Name As String = "Org_Name"
     End Class
     Private Sub DirectoryAdd_fun()
     End Sub
@@ -67,10 +92,6 @@ Partial Class Frm_CompanyMas
     Private Sub ShowRadComboValue(ByVal p1 As Object, ByVal p2 As Object)
     End Sub
     Private StringPool As Object
-    Friend WithEvents Tb_OrgAC As New TextBox
-    Friend WithEvents Tb_OrgAD As New TextBox
-    Friend WithEvents Tb_OrgDIR As New TextBox
-    Friend WithEvents Tb_OrgX As New TextBox
     Friend WithEvents Tb_Roc As New TextBox
     Friend NotInheritable Class UtilConstants
         Public Shared TRUE_VALUE As Object
@@ -87,7 +108,7 @@ Partial Class Frm_CompanyMas
     Private _Ds As DataSet
     Private _Ent As Object
     Private _Frm_Ent As Object
-    Private _XmlStructureBll As XmlStructureMas_BLL
+    Private _XmlStructureBll As W23ACBLL.XmlStructureMas_BLL
     Private _dv As Object
     Private c_right As Object
     Private clscontrol As Object
@@ -104,4 +125,41 @@ Partial Class Frm_CompanyMas
     Private rdoCurrency As Object
     Private rdoIndustry As Object
     Private rdoRegion As Object
+    ' Column names of the organisation tables, one constant per column.
+    Friend NotInheritable Class Tb_OrgAC
+        Public Const Asper_Date_LLP As String = "Asper_Date_LLP"
+        Public Const Bus_act As String = "Bus_act"
+        Public Const Cin As String = "Cin"
+        Public Const Country As String = "Country"
+        Public Const Currency As String = "Currency"
+        Public Const Declaration_Office As String = "Declaration_Office"
+        Public Const Dpan_no As String = "Dpan_no"
+        Public Const Industry As String = "Industry"
+        Public Const Officeraddress_Flag As String = "Officeraddress_Flag"
+        Public Const Org_Id As String = "Org_Id"
+        Public Const Pri_Inv_Fil As String = "Pri_Inv_Fil"
+        Public Const Roc_Code As String = "Roc_Code"
+        Public Const Web_sit As String = "Web_sit"
+        Public Const audit_bk_flag As String = "audit_bk_flag"
+        Public Const current_books As String = "current_books"
+        Public Const enum_accounting_code As String = "enum_accounting_code"
+        Public Const enum_cin_incorp As String = "enum_cin_incorp"
+        Public Const llp_cin_no As String = "llp_cin_no"
+        Public Const llp_dt_flag As String = "llp_dt_flag"
+        Public Const llp_end_yr As String = "llp_end_yr"
+        Public Const loan_finance As String = "loan_finance"
+        Public Const region As String = "region"
+        Public Const tan_no As String = "tan_no"
+        Public Const try_cur_books As String = "try_cur_books"
+    End Class
+End Class
+Partial Class Frm_CompanyMas
+    Private Delegate Sub ch()
+End Class
+Partial Class Frm_CompanyMas
+    ''' <summary>Asks which import to run; Importtype holds the choice after ShowDialog.</summary>
+    Friend Class frm_Importoption
+        Inherits Form
+        Public Importtype As String = ""
+    End Class
 End Class

@@ -15,7 +15,12 @@ Partial Class Frm_PrefanceShareCapital_MGT_7
     End Sub
     Friend Sub LoadData_preference2(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
-    Friend msgHeading As Object
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property msgHeading As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Txt_BY_TotalNominalAmount As Object
     Friend Txt_BY_TotalPaidupAmount As Object
     Friend Txt_DEC1_TotalNominalAmount As Object

@@ -55,10 +55,10 @@ Partial Public Class Frm_ShareCapital_MGT_7
 
         ' Yes is tested first, so Yes wins if both report Checked. If neither is checked,
         ' DataInput keeps whatever a new FormMGT7 starts with, and the entry is still added.
-        If Me.get___n2ecc640698d4b261e06ed01d().Checked Then
+        If Me.___n2ecc640698d4b261e06ed01d.Checked Then
             _entity.DataInput = My.Resources.Resource_UI.Yes
 
-        ElseIf Me.get___n7ca19a2994e0f667ba5e504e().Checked Then
+        ElseIf Me.___n7ca19a2994e0f667ba5e504e.Checked Then
             _entity.DataInput = My.Resources.Resource_UI.No
         End If
 
@@ -122,36 +122,36 @@ Partial Public Class Frm_ShareCapital_MGT_7
         ' Ten-class total. Val reads the leading number of each text and gives 0 for empty or
         ' non-numeric text, so blank fields count as zero: "200", "50" and eight blanks give 250,
         ' and "12abc" counts as 12. The Double result is turned back into text on assignment.
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
 
         ' Grand total: opening field __na5d1bfc41f7c667e3904d7c6 plus the ten class fields, minus
         ' the four deduction fields. With opening 1000, classes 200 and 50, and deductions 30 and
         ' 0 it is 1000 + 250 - 30 = 1220. A negative result is written as it stands.
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-            Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-            (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-             Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-             Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-             Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+            Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+            (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+             Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+             Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+             Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
 
     End Sub
@@ -163,28 +163,28 @@ Partial Public Class Frm_ShareCapital_MGT_7
     Private Sub TextBox37_TextChanged(sender As Object, e As EventArgs) Handles __n730cf5cef8fe9097fe1f450c.TextChanged
         ' Deduction subtotal: the same four fields the grand total subtracts, so with deductions
         ' 30, 0, 5 and blank it shows 35.
-        CType(Me.get___n3da5c199770b6698291ece54(), TextBox).Text() = Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-                  Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-                  Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-                  Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text())
+        CType(Me.__n3da5c199770b6698291ece54, TextBox).Text() = Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+                  Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+                  Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+                  Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text())
 
         ' The same grand-total formula as the class-field handlers, so a deduction edit and a
         ' class edit leave the grand total identical for the same inputs.
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-            Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-            (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-             Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-             Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-             Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+            Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+            (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+             Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+             Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+             Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
     End Sub
 
@@ -192,34 +192,34 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' Same two recomputations as TextBox72_TextChanged, hooked to the second class field.
     ''' </summary>
     Private Sub TextBox72_TextChanged_1(sender As Object, e As System.EventArgs) Handles __naa885d1d2fc9879a4af1d726.TextChanged
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
         ' The grand total is derived from the input fields themselves, not from the ten-class
         ' total written just above, so it stays correct however that box reads.
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-            Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-            (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-             Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-             Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-             Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+            Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+            (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+             Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+             Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+             Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
     End Sub
 
@@ -228,33 +228,33 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' totals.
     ''' </summary>
     Private Sub TextBox64_TextChanged(sender As Object, e As System.EventArgs) Handles __n0c5490ca2f6d61c2d410e790.TextChanged
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
 
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-        Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-        Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-        Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-        Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-        Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-        Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-        Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-        Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-        Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-        Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-        (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-         Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-         Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-         Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+        Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+        Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+        Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+        Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+        Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+        Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+        Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+        Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+        Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+        Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+        (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+         Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+         Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+         Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
     End Sub
 
@@ -262,68 +262,68 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' Same two recomputations, hooked to the fourth class field.
     ''' </summary>
     Private Sub TextBox58_TextChanged(sender As Object, e As System.EventArgs) Handles __na8d5dd63fba471ebcb1f3e8f.TextChanged
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
 
         ' Identical grand-total formula; any change to which fields are added or subtracted has to
         ' be made in every handler here, or the total will differ depending on which field was
         ' last edited.
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-        Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-        Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-        Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-        Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-        Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-        Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-        Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-        Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-        Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-        Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-        (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-         Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-         Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-         Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+        Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+        Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+        Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+        Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+        Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+        Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+        Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+        Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+        Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+        Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+        (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+         Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+         Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+         Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
     End Sub
 
     ''' <summary>
     ''' Same two recomputations, hooked to the fifth class field.
     ''' </summary>
     Private Sub TextBox39_TextChanged(sender As Object, e As System.EventArgs) Handles __n742ef2bb209e9ea73760a276.TextChanged
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-            Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-            (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-             Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-             Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-             Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+            Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+            (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+             Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+             Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+             Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
     End Sub
 
@@ -331,35 +331,35 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' Same two recomputations, hooked to the sixth class field.
     ''' </summary>
     Private Sub TextBox40_TextChanged(sender As Object, e As System.EventArgs) Handles __n2d37035d29adb13da1bc43a5.TextChanged
-        CType(Me.get___nabaf3907d9d8ae0f0abff3e5(), TextBox).Text() = Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-            Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-            Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-            Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-            Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-            Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-            Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-            Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-            Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-            Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text())
+        CType(Me.__nabaf3907d9d8ae0f0abff3e5, TextBox).Text() = Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+            Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+            Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+            Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+            Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+            Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+            Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+            Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+            Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+            Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text())
 
 
         ' Grand total once more with the identical formula, so editing this field gives the same
         ' figure as editing any other class or deduction field.
-        CType(Me.get___n9fb9d223021739797a567e44(), TextBox).Text = Val(CType(Me.get___na5d1bfc41f7c667e3904d7c6(), TextBox).Text()) + _
-                Val(CType(Me.get___n330f727f4b59150983aa6292(), TextBox).Text()) + _
-                Val(CType(Me.get___naa885d1d2fc9879a4af1d726(), TextBox).Text()) + _
-                Val(CType(Me.get___n0c5490ca2f6d61c2d410e790(), TextBox).Text()) + _
-                Val(CType(Me.get___na8d5dd63fba471ebcb1f3e8f(), TextBox).Text()) + _
-                Val(CType(Me.get___n742ef2bb209e9ea73760a276(), TextBox).Text()) + _
-                Val(CType(Me.get___n2d37035d29adb13da1bc43a5(), TextBox).Text()) + _
-                Val(CType(Me.get___n907fc8ee5625eb4ce539e155(), TextBox).Text()) + _
-                Val(CType(Me.get___n5ef358b2b0d9ec7733f53e68(), TextBox).Text()) + _
-                Val(CType(Me.get___nf5ced90fd1be73a76a863237(), TextBox).Text()) + _
-                Val(CType(Me.get___n88a570240d07fd1ed883b7b9(), TextBox).Text()) - _
-                (Val(CType(Me.get___n730cf5cef8fe9097fe1f450c(), TextBox).Text()) + _
-                 Val(CType(Me.get___n4e354948009000152409650b(), TextBox).Text()) + _
-                 Val(CType(Me.get___necabcf9456f655b8133caeb0(), TextBox).Text()) + _
-                 Val(CType(Me.get___n988af319139bfea146ca2abd(), TextBox).Text()))
+        CType(Me.__n9fb9d223021739797a567e44, TextBox).Text = Val(CType(Me.__na5d1bfc41f7c667e3904d7c6, TextBox).Text()) + _
+                Val(CType(Me.__n330f727f4b59150983aa6292, TextBox).Text()) + _
+                Val(CType(Me.__naa885d1d2fc9879a4af1d726, TextBox).Text()) + _
+                Val(CType(Me.__n0c5490ca2f6d61c2d410e790, TextBox).Text()) + _
+                Val(CType(Me.__na8d5dd63fba471ebcb1f3e8f, TextBox).Text()) + _
+                Val(CType(Me.__n742ef2bb209e9ea73760a276, TextBox).Text()) + _
+                Val(CType(Me.__n2d37035d29adb13da1bc43a5, TextBox).Text()) + _
+                Val(CType(Me.__n907fc8ee5625eb4ce539e155, TextBox).Text()) + _
+                Val(CType(Me.__n5ef358b2b0d9ec7733f53e68, TextBox).Text()) + _
+                Val(CType(Me.__nf5ced90fd1be73a76a863237, TextBox).Text()) + _
+                Val(CType(Me.__n88a570240d07fd1ed883b7b9, TextBox).Text()) - _
+                (Val(CType(Me.__n730cf5cef8fe9097fe1f450c, TextBox).Text()) + _
+                 Val(CType(Me.__n4e354948009000152409650b, TextBox).Text()) + _
+                 Val(CType(Me.__necabcf9456f655b8133caeb0, TextBox).Text()) + _
+                 Val(CType(Me.__n988af319139bfea146ca2abd, TextBox).Text()))
 
     End Sub
 

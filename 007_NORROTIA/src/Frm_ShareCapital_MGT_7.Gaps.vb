@@ -64,66 +64,6 @@ Partial Class Frm_ShareCapital_MGT_7
     Private fkk As Object
     Private Sub gdl(ByVal p1 As Object, ByVal p2 As Object, Optional ByVal p3 As Object = Nothing)
     End Sub
-    Private Function get___n0c5490ca2f6d61c2d410e790() As Object
-        Return Nothing
-    End Function
-    Private Function get___n2d37035d29adb13da1bc43a5() As Object
-        Return Nothing
-    End Function
-    Private Function get___n2ecc640698d4b261e06ed01d() As Object
-        Return Nothing
-    End Function
-    Private Function get___n330f727f4b59150983aa6292() As Object
-        Return Nothing
-    End Function
-    Private Function get___n3da5c199770b6698291ece54() As Object
-        Return Nothing
-    End Function
-    Private Function get___n4e354948009000152409650b() As Object
-        Return Nothing
-    End Function
-    Private Function get___n5ef358b2b0d9ec7733f53e68() As Object
-        Return Nothing
-    End Function
-    Private Function get___n730cf5cef8fe9097fe1f450c() As Object
-        Return Nothing
-    End Function
-    Private Function get___n742ef2bb209e9ea73760a276() As Object
-        Return Nothing
-    End Function
-    Private Function get___n7ca19a2994e0f667ba5e504e() As Object
-        Return Nothing
-    End Function
-    Private Function get___n88a570240d07fd1ed883b7b9() As Object
-        Return Nothing
-    End Function
-    Private Function get___n907fc8ee5625eb4ce539e155() As Object
-        Return Nothing
-    End Function
-    Private Function get___n988af319139bfea146ca2abd() As Object
-        Return Nothing
-    End Function
-    Private Function get___n9fb9d223021739797a567e44() As Object
-        Return Nothing
-    End Function
-    Private Function get___na5d1bfc41f7c667e3904d7c6() As Object
-        Return Nothing
-    End Function
-    Private Function get___na8d5dd63fba471ebcb1f3e8f() As Object
-        Return Nothing
-    End Function
-    Private Function get___naa885d1d2fc9879a4af1d726() As Object
-        Return Nothing
-    End Function
-    Private Function get___nabaf3907d9d8ae0f0abff3e5() As Object
-        Return Nothing
-    End Function
-    Private Function get___necabcf9456f655b8133caeb0() As Object
-        Return Nothing
-    End Function
-    Private Function get___nf5ced90fd1be73a76a863237() As Object
-        Return Nothing
-    End Function
     Friend WithEvents txt_R01C1 As New TextBox
     Friend WithEvents txt_R01C2 As New TextBox
     Friend WithEvents txt_R01C3 As New TextBox
@@ -200,4 +140,7 @@ Partial Class Frm_ShareCapital_MGT_7
     Private Function validate_data() As Object
         Return Nothing
     End Function
+End Class
+Partial Class Frm_ShareCapital_MGT_7
+    Private Delegate Sub delegate_no_params()
 End Class

@@ -34,7 +34,9 @@ Partial Class Frm_ShareHolding
     End Sub
     Private Sub Cal_Tot_Persent_Sub()
     End Sub
-    Private Sub CalculateField(ByVal p1 As Object, ByVal p2 As Object)
+    ''' <summary>Places the stored value of a cell key in its box (the FillData lookup).</summary>
+    Private Sub CalculateField(ByVal TagId As String, ByVal txt As TextBox)
+        FillData(TagId, txt)
     End Sub
     Private Function CallSaveButton_VarlidateData() As Object
         Return Nothing
@@ -88,8 +90,11 @@ Partial Class Frm_ShareHolding
             Return Nothing
         End Function
     End Class
-    Private Function GetProductConstant(ByVal p1 As Object) As Object
-        Return Nothing
+    ''' <summary>
+    ''' Product constants are numeric-id lookups the code hides: a plain stand-in that returns 0.
+    ''' </summary>
+    Private Function GetProductConstant(ByVal id As Integer) As Integer
+        Return 0
     End Function
     Private Sub Get_Share()
     End Sub
@@ -323,10 +328,25 @@ Partial Class Frm_ShareHolding
     End Sub
     Private Sub fn_save_pre()
     End Sub
-    Private Sub guj(ByVal p1 As Object, ByVal p2 As Object)
+    ''' <summary>Places the stored value of a cell key in its box (the FillData lookup).</summary>
+    Private Sub guj(ByVal TagId As String, ByVal txt As TextBox)
+        FillData(TagId, txt)
     End Sub
-    Private Sub guk(ByVal p1 As Object, ByVal p2 As Object)
+    ''' <summary>Places the stored value and record id of a key in its box (the FillDataDefault lookup).</summary>
+    Private Sub guk(ByVal TagId As String, ByVal txt As TextBox)
+        FillDataDefault(TagId, txt)
     End Sub
+    ' The TextChanged handlers are also run directly, with no sender.
+    Private Sub guw()
+        guw(Nothing, EventArgs.Empty)
+    End Sub
+    Private Sub gux()
+        gux(Nothing, EventArgs.Empty)
+    End Sub
+    Private Sub guy()
+        guy(Nothing, EventArgs.Empty)
+    End Sub
+    Private Delegate Sub FillData_FIIDTL_BG_Call(ByVal sender As Object, ByVal e As EventArgs)
     Private strYear As Object
     Private tabAddInfo As Object
     Private tlbar As Object
@@ -740,7 +760,6 @@ Partial Class Frm_ShareHolding
     Friend WithEvents txt_Share_R32_C8 As New TextBox
     Private Sub txt_tht_tl_c()
     End Sub
-    Private user_bookID As Object
     Private Sub winSheet_SetImage(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object, ByVal p5 As Object, ByVal p6 As Object)
     End Sub
     Private xlWorkSheetControl1 As Object

@@ -128,7 +128,7 @@ Partial Class Frm_Share_Capital
         Return Nothing
     End Function
     Private tagColumnpkh As Object
-    Friend WithEvents tbinc As New TextBox
+    Friend WithEvents tbinc As New TabPage
     Friend WithEvents tbxAfter_CurrencyDifference As New TextBox
     Friend WithEvents tbxAfter_ExtendOfParticipation As New TextBox
     Friend WithEvents tbxAfter_OtherInternalBudget As New TextBox
@@ -269,4 +269,14 @@ Partial Class Frm_Share_Capital
     Friend WithEvents txtL1_8 As New TextBox
     Friend WithEvents txtL1_9 As New TextBox
     Private valueColumn As Object
+End Class
+Partial Class Frm_Share_Capital
+    ' The cell-fill calls with a key and a box are the fso lookup.
+    Private Sub fst(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
+    End Sub
+End Class
+Partial Class Frm_Share_Capital
+    ' The MGT-7 data that init loads and DisplayGrid reads.
+    Private DataSet As System.Data.DataSet
 End Class

@@ -89,7 +89,7 @@ Partial Class Frm_Transdetails
         Public Const memberid_eq As String = ""
         Public Const min_rn As String = ""
         Public Const min_tid As String = ""
-        Public Const nb As String = ""
+        Public Shared nb As Object
         Public Const numerator As String = ""
         Public Const ptid As String = ""
         Public Const reps_data As String = ""
@@ -112,7 +112,8 @@ Partial Class Frm_Transdetails
     End Class
     Friend Sub refreshlist(ByVal arg1 As Object)
     End Sub
-    Friend Function ReplaceQuotes(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function ReplaceQuotes(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return CStr(text).Replace("'", "''")
     End Function
 End Class

@@ -4,13 +4,22 @@ Partial Class Frm_Word
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend NotInheritable Class DocumentContainer1
-        Public Shared document As Object
         Public Shared Function OnResize(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
         Public Shared Function CloseControl(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
+        Public NotInheritable Class document
+            Public Shared Bookmarks As Object
+            Public Shared Function Range(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Application As Object
+            Public Shared Function SaveAs(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend NotInheritable Class gSF
         Public Shared FormAudtComments As Object
@@ -24,7 +33,11 @@ Partial Class Frm_Word
         Public Shared Function Focus(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
-        Public Shared _factoryBtnPaste As Object
+        Public NotInheritable Class _factoryBtnPaste
+            Public Shared Function PerformClick(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend NotInheritable Class DBa
         Public Shared Function GetCurrentYear(ParamArray args() As Object) As Object

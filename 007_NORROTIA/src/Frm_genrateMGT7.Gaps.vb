@@ -6,19 +6,19 @@ Partial Class Frm_genrateMGT7
         Public Const Text As String = ""
     End Class
     Friend NotInheritable Class AxOWC11_Incentive
-        Public Const ActiveSheet As String = ""
+        Public Shared ActiveSheet As Object
         Public Shared Function Export(ParamArray args() As Object) As String
             Return ""
         End Function
     End Class
     Friend NotInheritable Class AxOWC11_Phy
-        Public Const ActiveSheet As String = ""
+        Public Shared ActiveSheet As Object
         Public Shared Function Export(ParamArray args() As Object) As String
             Return ""
         End Function
     End Class
     Friend NotInheritable Class AxOWC11_Trustee
-        Public Const ActiveSheet As String = ""
+        Public Shared ActiveSheet As Object
         Public Shared Function Export(ParamArray args() As Object) As String
             Return ""
         End Function
@@ -39,8 +39,9 @@ Partial Class Frm_genrateMGT7
     Friend NotInheritable Class CommonVariables
         Public Const FYTo As String = ""
     End Class
-    Friend Function ConvertToInteger(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function ConvertToInteger(ByVal value As Object) As Integer
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(Val(CStr(value).Replace(",", "")))
     End Function
     Friend NotInheritable Class cv
         Public Shared Function FullName(ParamArray args() As Object) As String
@@ -145,8 +146,9 @@ Partial Class Frm_genrateMGT7
     End Sub
     Friend Sub GetXbrlElements()
     End Sub
-    Friend Function isValidCin(ByVal arg1 As Object) As Boolean
-        Return False
+    Friend Function isValidCin(ByVal cin As Object) As Boolean
+        ' A CIN is 21 characters: L/U, five digits, two letters, four digits, three letters, six digits.
+        Return cin IsNot Nothing AndAlso System.Text.RegularExpressions.Regex.IsMatch(CStr(cin).Trim.ToUpper, "^[LU]\d{5}[A-Z]{2}\d{4}[A-Z]{3}\d{6}$")
     End Function
     Friend WithEvents lblAuthorisedMemberId As New Label
     Friend WithEvents lblCheck1 As New Label
@@ -164,11 +166,22 @@ Partial Class Frm_genrateMGT7
     Friend WithEvents lblOption5 As New Label
     Friend WithEvents lblOption6 As New Label
     Public lifinalresult As System.Windows.Forms.DialogResult
-    Friend Const MessageBoxCaption As String = ""
-    Friend Function Object2String(ByVal arg1 As Object) As Object
-        Return Nothing
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property MessageBoxCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Friend Function Object2String(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
-    Friend Const ProductTitle As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property ProductTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend NotInheritable Class ReportPath_BLL
         Public Shared Function SubmitProformaInformation(ParamArray args() As Object) As String
             Return ""
@@ -199,24 +212,24 @@ Partial Class Frm_genrateMGT7
     Public spr_detailofpenalty As Object
     Public spr_membersfromannualgenmtg As Object
     Friend NotInheritable Class sprCapitalisation
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
+            Return Nothing
         End Function
     End Class
     Friend NotInheritable Class sprChangeCapital
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
+            Return Nothing
         End Function
     End Class
     Friend NotInheritable Class Spreadsheet1
-        Public Const ActiveSheet As String = ""
+        Public Shared ActiveSheet As Object
     End Class
     Friend NotInheritable Class Spreadsheet2
-        Public Const ActiveSheet As String = ""
+        Public Shared ActiveSheet As Object
     End Class
     Friend NotInheritable Class sprShareTransfer
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
+            Return Nothing
         End Function
     End Class
     Friend Sub SubmitMemberData()
@@ -238,8 +251,8 @@ Partial Class Frm_genrateMGT7
     Friend Function ValidateEntry(ByVal arg1 As Object) As Boolean
         Return False
     End Function
-    Friend Function ValidateNumber(ByVal arg1 As Object) As Boolean
-        Return False
+    Friend Function ValidateNumber(ByVal value As Object) As Boolean
+        Return value IsNot Nothing AndAlso IsNumeric(value)
     End Function
     Friend Function ValidateText(ByVal arg1 As Object) As Boolean
         Return False

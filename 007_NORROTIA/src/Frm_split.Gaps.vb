@@ -1,9 +1,10 @@
 ' Members that the pieces of Frm_split use and no piece declares, written from their callers.
 Partial Class Frm_split
     Friend NotInheritable Class DataManager
-        Public Const CurrUsr As String = ""
+        Public Shared CurrUsr As Object
     End Class
-    Friend Function NVS(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function NVS(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
 End Class

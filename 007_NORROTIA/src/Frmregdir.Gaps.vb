@@ -11,7 +11,7 @@ Partial Class Frmregdir
         Public Shared Function SetDCADetails(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Const htmldoc As String = ""
+        Public Shared htmldoc As Object
     End Class
     Friend NotInheritable Class GeneralFunctions
         Public Const GETFlageVal As String = ""

@@ -125,11 +125,7 @@ Partial Class ImportNewPdf
     Friend con_FlagDefault As Object
     Friend Para_Directors_By_Order_No As Object
     Friend NAME_SEPARATOR As Object
-    Friend NotInheritable Class ds
-        Public Shared Function Tables(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-    End Class
+    Friend ds As Object
     Friend Function GetFENTAROFactTag(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function

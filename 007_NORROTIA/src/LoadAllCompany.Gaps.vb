@@ -1,11 +1,23 @@
 ' Members that the pieces of LoadAllCompany use and no piece declares, written from their callers.
 Partial Class LoadAllCompany
-    Friend Function Convert2String(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As String
-        Return ""
+    Friend Function Convert2String(ByVal value As Object, Optional ByVal defaultValue As Object = "") As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return CStr(defaultValue)
+        Return CStr(value)
     End Function
-    Friend Function CStrFC(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function CStrFC(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
-    Friend CurrentCompanyID As Object
-    Friend Const CurrentCompanyName As String = ""
+    ' The company the user works on.
+    Friend ReadOnly Property CurrentCompanyID As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    ' The name of the company the user works on.
+    Friend ReadOnly Property CurrentCompanyName As String
+        Get
+            Return CLSCompny.c_CoName
+        End Get
+    End Property
 End Class

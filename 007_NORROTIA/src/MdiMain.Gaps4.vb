@@ -44,7 +44,12 @@ Partial Class MdiMain
     Friend gstrAppHelpFiles As Object
     Friend Const gstrAppSignActase As String = ""
     Friend Const gstrAppVerion As String = ""
-    Friend gstrCurYear As Object
+    ' The financial year worked on.
+    Friend ReadOnly Property gstrCurYear As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
     Friend Const gstrSoftwareName As String = ""
     Friend Function IsInternetAvailable() As Boolean
         Return False
@@ -90,4 +95,53 @@ Partial Class MdiMain
     End Sub
     Friend Zero As Object
     Friend ZeroInt As Object
+    ' Members other screens reach through the main window.
+    Public Shared ReadOnly Property ApplicationTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Public Shared ReadOnly Property DefaultMessageboxcaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Public Shared ReadOnly Property pub_MessageCommon As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    ' Callers pass it where the BLL takes the company id.
+    Public Shared ReadOnly Property pub_CompanyName As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Public DefaultColorTheme As Object
+    Public dockpanel As New WeifenLuo.WinFormsUI.DockPanel
+    ' Child screens are opened inside the main window.
+    Public ReadOnly Property Host As Form
+        Get
+            Return Me
+        End Get
+    End Property
+    Public pCtrlNodeName As String = ""
+    Public FRM_FORM_2 As frm_Form2
+    Public WithEvents qReso As New ListView
+    Public refno As Integer
+    Public WithEvents tbcDocsCont As New TabControl
+    Public WithEvents zml_trvMenu As New TreeView
+    ' Avoids generating the XML twice: gives True when the named form has its XML generated already;
+    ' nothing records that here, so it is always False.
+    Public Function Fnavoidinggeneratexml(ByVal formName As Object) As Boolean
+        Return False
+    End Function
+    ' Selects the bookmark in the active document screen, when it has one.
+    Public Sub ShowBookMarkSelection(ByVal bookmarkName As Object)
+        Dim child As Form = Me.ActiveMdiChild
+        If child Is Nothing Then Return
+        If child.GetType().GetMethod("ShowBookMarkSelection") IsNot Nothing Then
+            CallByName(child, "ShowBookMarkSelection", CallType.Method, CStr(bookmarkName))
+        End If
+    End Sub
 End Class

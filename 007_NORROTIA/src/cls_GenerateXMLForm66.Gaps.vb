@@ -4,8 +4,9 @@ Partial Class cls_GenerateXMLForm66
     Friend Function JoCvtNonDateXMLConst(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Function JONullToStr(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function JONullToStr(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
     Friend NotInheritable Class SubRSREGIS
         Public Const CheckON As String = ""

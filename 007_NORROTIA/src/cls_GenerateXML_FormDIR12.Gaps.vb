@@ -126,54 +126,26 @@ Partial Class cls_GenerateXML_FormDIR12
     Friend Const LessThanSlash As String = "</"
     Friend Const Link_ADateOfReport As String = "ADateOfReport"
     Friend Const Link_AnnualGeneralMeetingDate As String = "AnnualGeneralMeetingDate"
-    Friend NotInheritable Class Link_AppointmentCount
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_CessationCount
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_ChangeTypeCode
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_ChangeTypeDescription
-        Public Const Trim As String = ""
-    End Class
+    Friend Const Link_AppointmentCount As String = ""
+    Friend Const Link_CessationCount As String = ""
+    Friend Const Link_ChangeTypeCode As String = ""
+    Friend Const Link_ChangeTypeDescription As String = ""
     Friend NotInheritable Class Link_ChangeTypeName
         Public Const Trim As String = "Trim"
     End Class
-    Friend NotInheritable Class Link_ChangeTypeSection
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_CompanyAddress
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_CompanyEmail
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_DirectorDesignation
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_DirectorDIN
-        Public Const Trim As String = ""
-    End Class
+    Friend Const Link_ChangeTypeSection As String = ""
+    Friend Const Link_CompanyAddress As String = ""
+    Friend Const Link_CompanyEmail As String = ""
+    Friend Const Link_DirectorDesignation As String = ""
+    Friend Const Link_DirectorDIN As String = ""
     Friend NotInheritable Class Link_DirectorName
         Public Const Trim As String = "Trim"
     End Class
-    Friend NotInheritable Class Link_IsThisFirstTimeReportFiling
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_ReferenceNo
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_ReportingCurrency
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Link_ResolutionDate
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class Mas_Company_Links
-        Public Const Trim As String = ""
-    End Class
+    Friend Const Link_IsThisFirstTimeReportFiling As String = ""
+    Friend Const Link_ReferenceNo As String = ""
+    Friend Const Link_ReportingCurrency As String = ""
+    Friend Const Link_ResolutionDate As String = ""
+    Friend Const Mas_Company_Links As String = ""
     Friend Const Rd_No_Radio As String = ""
     Friend Const Rd_Yes_Radio As String = ""
     Friend Const Tbl_AddressMas As String = "AddressMas"

@@ -12,16 +12,12 @@ Partial Class cls_GenerateXML_FormDPT3
         Public Shared State_Code As Object
         Public Shared Country_Code As Object
         Public Shared PINCode As Object
-        Public Shared ApplicableSectionCode As Object
         Public Shared Value_Text As Object
         Public Shared DisplayText As Object
         Public Shared FieldName As Object
-        Public Shared NatureOfTransaction As Object
         Public Shared EnumID As Object
         Public Shared EnumName As Object
-        Public Shared Terms As Object
         Public Shared TermsAndConditions As Object
-        Public Shared TermsDPT3 As Object
         Public Shared AllTermsAndConditions As Object
         Public Shared Value_Decimal As Object
         Public Shared Name As Object
@@ -31,12 +27,24 @@ Partial Class cls_GenerateXML_FormDPT3
         Public Shared DataNameID As Object
         Public Shared FieldType As Object
         Public Shared DataName As Object
-        Public Shared CompanyName As Object
+        Public NotInheritable Class ApplicableSectionCode
+            Public Shared Trim As Object
+        End Class
+        Public NotInheritable Class NatureOfTransaction
+            Public Shared Trim As Object
+        End Class
+        Public NotInheritable Class Terms
+            Public Shared Trim As Object
+        End Class
+        Public NotInheritable Class TermsDPT3
+            Public Shared Trim As Object
+        End Class
+        Public NotInheritable Class CompanyName
+            Public Shared Trim As Object
+        End Class
     End Class
     Friend MasterCodeTable As Object
-    Friend NotInheritable Class MasterTableName_XmlName
-        Public Shared Trim As Object
-    End Class
+    Friend MasterTableName_XmlName As Object
     Friend MasterTable_FormDPT3 As Object
     Friend MasterTable_ADR As Object
     Friend OpeningBracket As Object
@@ -63,7 +71,9 @@ Partial Class cls_GenerateXML_FormDPT3
         Public Shared Trim As Object
     End Class
     Friend NotInheritable Class FromDateFormat
-        Public Shared ToLower As Object
+        Public NotInheritable Class ToLower
+            Public Shared Trim As Object
+        End Class
     End Class
     Friend ChargeBorrowingsKey As Object
     Friend ChargeBorrowings As Object

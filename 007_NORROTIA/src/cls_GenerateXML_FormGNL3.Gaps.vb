@@ -1,23 +1,27 @@
 ' Members that the pieces of cls_GenerateXML_FormGNL3 use and no piece declares, written from their callers.
 Partial Class cls_GenerateXML_FormGNL3
     Friend Const Addr_Separator As String = ""
-    Friend Function ChkDBNull(ByVal arg1 As Object, ByVal arg2 As Object) As String
-        Return ""
+    Friend Function ChkDBNull(ByVal value As Object, ByVal dataType As Object) As Object
+        ' A null comes back as the empty value of the asked type: "" for DBType_Str, else 0.
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(CStr(dataType) = DBType_Str, CObj(""), CObj(0))
+        Return value
     End Function
     Friend Const Close_Dedi As String = ""
-    Friend Function ConWebDB(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function ConWebDB(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
-    Friend Function ConXMLText(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function ConXMLText(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return System.Security.SecurityElement.Escape(CStr(text))
     End Function
     Friend DataType_ActiveDateFromat As Object
     Friend DataType_Boolean As Object
     Friend DataType_Date As Object
     Friend DataType_Int As Object
-    Friend DBType_Dec As Object
-    Friend DBType_Num As Object
-    Friend DBType_Str As Object
+    Friend Const DBType_Dec As String = "D"
+    Friend Const DBType_Num As String = "N"
+    Friend Const DBType_Str As String = "S"
     Friend Const DesigCode_1 As String = ""
     Friend Const DesigCode_10 As String = ""
     Friend Const DesigCode_2 As String = ""

@@ -7,9 +7,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend Function fCommon_ConvertToString(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend NotInheritable Class cnst_Tab_FORM22_INC
-        Public Shared Trim As Object
-    End Class
+    Friend cnst_Tab_FORM22_INC As Object
     Friend cnst_DataType_String As Object
     Friend cnst_Tab_Form18 As Object
     Friend cnst_str_Value_38009 As Object
@@ -37,12 +35,8 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_Desig_1 As Object
     Friend cnst_Tab_Description_Master As Object
     Friend cnst_DataType_Decimal As Object
-    Friend NotInheritable Class cnst_str_ASSESSOR_PAN
-        Public Shared Trim As Object
-    End Class
-    Friend NotInheritable Class cnst_str_Flat_or_Door_or_Block_no
-        Public Shared Trim As Object
-    End Class
+    Friend cnst_str_ASSESSOR_PAN As Object
+    Friend cnst_str_Flat_or_Door_or_Block_no As Object
     Friend cnst_str_Road_Street_PO_Area_Location As Object
     Friend cnst_str_AddressLine1 As Object
     Friend cnst_str_AddressLine2 As Object

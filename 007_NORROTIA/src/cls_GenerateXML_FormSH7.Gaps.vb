@@ -55,8 +55,9 @@ Partial Class cls_GenerateXML_FormSH7
     Friend Const cstr_TypeDesc4 As String = ""
     Friend Const cstr_TypeDesc5 As String = ""
     Friend Const cstr_TypeDesc6 As String = ""
-    Friend Function EscapeXml(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function EscapeXml(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return System.Security.SecurityElement.Escape(CStr(text))
     End Function
     Friend Const gc_Amd_No_ As String = ""
     Friend Const gc_ClientID As String = ""
@@ -101,12 +102,8 @@ Partial Class cls_GenerateXML_FormSH7
     Friend gc_PoRFSH7_41_Opt6 As Object
     Friend gc_PoRFSH7_41_Table As Object
     Friend Const gc_PoRFSH7_Anchor_Bais1_chi_quar As String = ""
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bais1_City
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bais1_Cliaddr
-        Public Const Trim As String = ""
-    End Class
+    Friend Const gc_PoRFSH7_Anchor_Bais1_City As String = ""
+    Friend Const gc_PoRFSH7_Anchor_Bais1_Cliaddr As String = ""
     Friend Const gc_PoRFSH7_Anchor_Bais1_Floor As String = ""
     Friend Const gc_PoRFSH7_Anchor_Bais1_IND As String = ""
     Friend Const gc_PoRFSH7_Anchor_Bais1_Prv As String = ""
@@ -114,43 +111,19 @@ Partial Class cls_GenerateXML_FormSH7
     Friend Const gc_PoRFSH7_Anchor_Bais1_Quarter As String = ""
     Friend Const gc_PoRFSH7_Anchor_Bais1_Unit As String = ""
     Friend Const gc_PoRFSH7_Anchor_Bais_Cliaddr As String = ""
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bal_Cur
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bal_Cur1
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bal_Pre
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_Bal_Pre1
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PorFSH7_Anchor_BilanceSheet_SigDate
-        Public Const Trim As String = ""
-    End Class
+    Friend Const gc_PoRFSH7_Anchor_Bal_Cur As String = ""
+    Friend Const gc_PoRFSH7_Anchor_Bal_Cur1 As String = ""
+    Friend Const gc_PoRFSH7_Anchor_Bal_Pre As String = ""
+    Friend Const gc_PoRFSH7_Anchor_Bal_Pre1 As String = ""
+    Friend Const gc_PorFSH7_Anchor_BilanceSheet_SigDate As String = ""
     Friend Const gc_PorFSH7_Anchor_BilanceSheet_SigDate1 As String = ""
-    Friend NotInheritable Class gc_PorFSH7_Anchor_BilanceSheet_SigDate2
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_IncomeStatement_CurEnd
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_IncomeStatement_CurStart
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_IncomeStatement_PreEnd
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_IncomeStatement_PreStart
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_ProfitLoss_Conpany
-        Public Const Trim As String = ""
-    End Class
-    Friend NotInheritable Class gc_PoRFSH7_Anchor_register_date
-        Public Const Trim As String = ""
-    End Class
+    Friend Const gc_PorFSH7_Anchor_BilanceSheet_SigDate2 As String = ""
+    Friend Const gc_PoRFSH7_Anchor_IncomeStatement_CurEnd As String = ""
+    Friend Const gc_PoRFSH7_Anchor_IncomeStatement_CurStart As String = ""
+    Friend Const gc_PoRFSH7_Anchor_IncomeStatement_PreEnd As String = ""
+    Friend Const gc_PoRFSH7_Anchor_IncomeStatement_PreStart As String = ""
+    Friend Const gc_PoRFSH7_Anchor_ProfitLoss_Conpany As String = ""
+    Friend Const gc_PoRFSH7_Anchor_register_date As String = ""
     Friend gc_PoRFSH7_Chk_Field1 As Object
     Friend gc_PoRFSH7_Chk_Field2 As Object
     Friend gc_PoRFSH7_Chk_Field3 As Object

@@ -2,8 +2,9 @@
 Partial Class cls_GenerateXML_FormPAS3
     Friend adend As Object
     Friend adstart As Object
-    Friend Function CheckNullStr(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function CheckNullStr(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
     Friend conBusinessCategory As Object
     Friend Const conEndTag As String = ""
@@ -23,8 +24,8 @@ Partial Class cls_GenerateXML_FormPAS3
     Friend f12bAadcs20 As Object
     Friend f12bAda10 As Object
     Friend NotInheritable Class Form1_Entity
-        Public Const colForm2Pas3_SectionDtl As String = ""
-        Public Const colForm2Pas3_SectionDtlItem As String = ""
+        Public Shared colForm2Pas3_SectionDtl As Object
+        Public Shared colForm2Pas3_SectionDtlItem As Object
     End Class
     Friend Function FormatState(ByVal arg1 As Object) As Object
         Return Nothing
@@ -95,9 +96,7 @@ Partial Class cls_GenerateXML_FormPAS3
     Friend gsDesignXMLClass As Object
     Friend gSeqFlag As Object
     Friend gSeqNo As Object
-    Friend NotInheritable Class gsFormtext
-        Public Const Trim As String = ""
-    End Class
+    Friend Const gsFormtext As String = ""
     Friend gsNumFormat As Object
     Friend Const gTableName As String = ""
     Friend gTblName As Object

@@ -45,8 +45,9 @@ Partial Class cls_Generatexml_FormAOC4
     Friend cnsPY As Object
     Friend cnsStatusNo As Object
     Friend cnsStatusYes As Object
-    Friend Function ConvertToDecimal(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function ConvertToDecimal(ByVal value As Object) As Decimal
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CDec(Val(CStr(value).Replace(",", "")))
     End Function
     Friend Const CPYear As String = ""
     Friend Function CreateTabSpace(ByVal arg1 As Object) As Object
@@ -93,8 +94,9 @@ Partial Class cls_Generatexml_FormAOC4
             Return ""
         End Function
     End Class
-    Friend Function FixNull(ByVal arg1 As Object, ByVal arg2 As Object) As String
-        Return ""
+    Friend Function FixNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Const Form29A_FDTL001 As String = ""
     Friend Const Form30A_FDTL001 As String = ""
@@ -252,8 +254,9 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Const PitchBori7A As String = ""
     Friend Const PsumConInvest As String = ""
     Friend R20300 As Object
-    Friend Function RmvNull(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As Object
-        Return Nothing
+    Friend Function RmvNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Function RmvPrmk(ByVal arg1 As Object) As String
         Return ""
@@ -281,8 +284,9 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Sub ValidatedatafromForm23b()
     End Sub
     Friend Value_Y As Object
-    Friend Function vfnRemoveSpecialForXBRL(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function vfnRemoveSpecialForXBRL(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return System.Security.SecurityElement.Escape(CStr(text))
     End Function
     Friend Sub WriteTypeH1()
     End Sub
@@ -337,4 +341,7 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Function zXT51AG() As Object
         Return Nothing
     End Function
+    ' Unit markers of the amount walk: no unit and the empty unit element.
+    Public Const NoUnit As String = ""
+    Public Const EmptyUnit As String = ""
 End Class

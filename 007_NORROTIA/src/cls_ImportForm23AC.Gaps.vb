@@ -25,8 +25,9 @@ Partial Class cls_ImportForm23AC
     Friend Function changersrcd(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Function CleanStringForXML(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CleanStringForXML(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return System.Security.SecurityElement.Escape(CStr(text))
     End Function
     Friend NotInheritable Class cls_ColOrderByNumbers23AC
         Public Const Col_First As String = "Col_First"
@@ -38,9 +39,9 @@ Partial Class cls_ImportForm23AC
         Public Const Value As String = "Value"
     End Class
     Friend NotInheritable Class cls_FinancialValidations23AC
-        Public Const cls_ColumnNames23AC As String = ""
-        Public Const cls_ReportKind23AC As String = ""
-        Public Const cls_TablesNames23AC As String = ""
+        Public Shared cls_ColumnNames23AC As Object
+        Public Shared cls_ReportKind23AC As Object
+        Public Shared cls_TablesNames23AC As Object
     End Class
     Friend NotInheritable Class cls_ReportKind23AC
         Public Const Original As String = ""
@@ -239,8 +240,9 @@ Partial Class cls_ImportForm23AC
     Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_PERIODO_IMPOSTA As Object
     Friend CONTAB_GIORNALI_NOME As Object
     Friend CONTAB_GIORNALI_PERIODO_IMPOSTA As Object
-    Friend Function CopyFile(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function CopyFile(ByVal sourcePath As Object, ByVal targetPath As Object) As Boolean
+        System.IO.File.Copy(CStr(sourcePath), CStr(targetPath), True)
+        Return True
     End Function
     Friend DatasetNewTag As Object
     Friend Sub DeleteTagData(ByVal arg1 As Object)
@@ -266,7 +268,12 @@ Partial Class cls_ImportForm23AC
             Return ""
         End Function
     End Class
-    Friend Const MAIN_TITLE_MESSAGE As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property MAIN_TITLE_MESSAGE As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend MSG_ADD As Object
     Friend MSG_ALREADY_EXISTS As Object
     Friend myRow As Object

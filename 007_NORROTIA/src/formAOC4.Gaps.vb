@@ -162,10 +162,23 @@ Partial Class formAOC4
     Private wbUSD As Object
     Private wbVal As Object
     Private wbdatadellmsg As Object
-    Private wbdef As Object
     Private wbplschkDtlAgustB1 As Object
     Private wbstk_country As Object
     Private Function xFld(ByVal p1 As Object, ByVal p2 As Object) As Object
         Return Nothing
     End Function
+End Class
+Partial Class formAOC4
+    Private Delegate Sub FBE()
+End Class
+Partial Class formAOC4
+    ''' <summary>The date-type choice dialog that the sheet opens for its date columns.</summary>
+    Friend Class Frm_DateType
+        Inherits Form
+        Private _option As String = ""
+        Public Sub SendOption(ByVal opt As String)
+            _option = opt
+            Me.Text = opt
+        End Sub
+    End Class
 End Class

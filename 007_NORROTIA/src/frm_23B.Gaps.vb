@@ -3,9 +3,7 @@ Partial Class frm_23B
     Friend TitleForMessageBox As Object
     Friend RB_YES As Object
     Friend RB_NO As Object
-    Friend NotInheritable Class FromDate
-        Public Shared Year As Object
-    End Class
+    Friend FromDate As Object
     Friend RB_NA As Object
     Friend USERGUIDE_TITLE As Object
     Friend SAVEMESSAGE As Object

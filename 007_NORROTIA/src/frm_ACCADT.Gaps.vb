@@ -4,10 +4,21 @@ Partial Class frm_ACCADT
     End Sub
     Friend Sub FillMonthFormatCombo(ByVal arg1 As Object)
     End Sub
-    Friend G_Compid As Object
+    ' The company the user works on.
+    Friend ReadOnly Property G_Compid As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend G_MDIParent As Object
-    Friend Const G_MsgTitle As String = ""
-    Friend Function NzDefault(ByVal arg1 As Object, ByVal arg2 As Object) As String
-        Return ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property G_MsgTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Friend Function NzDefault(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
 End Class

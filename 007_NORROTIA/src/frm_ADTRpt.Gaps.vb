@@ -1,7 +1,8 @@
 ' Members that the pieces of frm_ADTRpt use and no piece declares, written from their callers.
 Partial Class frm_ADTRpt
-    Friend Function CheckStr(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function CheckStr(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
     Friend NotInheritable Class clsManipulation
         Public Shared Function FillWebcomboCtrlData(ParamArray args() As Object) As String
@@ -20,7 +21,12 @@ Partial Class frm_ADTRpt
     Friend Function ConvertYNTopOpt(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Const DispCaption As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property DispCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Function GetDate1(ByVal arg1 As Object) As String
         Return ""
     End Function

@@ -3,6 +3,11 @@ Partial Class frm_AdminPwd
     Friend Sub EndApplication()
     End Sub
     Friend Const gc_ActiveCertificateFile As String = ""
-    Friend Const gc_ApplicationTitle As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property gc_ApplicationTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Const gc_TempFileLocation As String = ""
 End Class

@@ -16,8 +16,9 @@ Partial Class frm_BoardMeeting
         Public Const Signature As String = ""
         Public Const Subcommittee As String = ""
     End Class
-    Friend Function CheckNothing(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As String
-        Return ""
+    Friend Function CheckNothing(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Sub cleargrid()
     End Sub
@@ -34,20 +35,20 @@ Partial Class frm_BoardMeeting
     Friend NotInheritable Class GlobalCL
         Public Const ReportTypeReviewBoardID As String = ""
     End Class
-    Friend Function IsNotNull(ByVal arg1 As Object) As Boolean
-        Return False
+    Friend Function IsNotNull(ByVal value As Object) As Boolean
+        Return Not (value Is Nothing OrElse IsDBNull(value))
     End Function
     Friend NotInheritable Class lvwBrdResolution
         Public Shared Function FindItemWithText(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Const Items As String = ""
+        Public Shared Items As Object
         Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
             Return ""
         End Function
     End Class
     Friend NotInheritable Class lvwTaskDetails
-        Public Const Items As String = ""
+        Public Shared Items As Object
         Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
             Return ""
         End Function
@@ -59,8 +60,9 @@ Partial Class frm_BoardMeeting
     Friend Function MergeName(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
         Return Nothing
     End Function
-    Friend Function NullToBoolean(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function NullToBoolean(ByVal value As Object) As Boolean
+        If value Is Nothing OrElse IsDBNull(value) Then Return False
+        Return CBool(value)
     End Function
     Friend NotInheritable Class RegisClient
         Public Const CurrentCommID As String = ""

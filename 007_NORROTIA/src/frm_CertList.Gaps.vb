@@ -10,9 +10,9 @@ Partial Class frm_CertList
     Friend Const directronbrdM_TBL As String = ""
     Friend NotInheritable Class dummyvariable
         Public Const glbcompanyID As String = ""
-        Public Const glbfrmadmpwd As String = ""
+        Public Shared glbfrmadmpwd As Object
         Public Const glbmessageheader As String = ""
-        Public Const glbopendialog As String = ""
+        Public Shared glbopendialog As Object
         Public Const glbuninst As String = ""
     End Class
     Friend NotInheritable Class Et_datetocurrent

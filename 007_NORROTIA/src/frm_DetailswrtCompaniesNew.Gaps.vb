@@ -1,8 +1,14 @@
 ' Members that the pieces of frm_DetailswrtCompaniesNew use and no piece declares, written from their callers.
 Partial Class frm_DetailswrtCompaniesNew
-    Friend Const AssemblyTitle As String = ""
-    Friend Function ConvertNull_EmptyStr(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property AssemblyTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Friend Function ConvertNull_EmptyStr(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Sub EP(ByVal arg1 As Object)
     End Sub

@@ -2,17 +2,23 @@
 Partial Class frm_DetlSpecBnkNotes
     Friend Const Col_Data As String = "Data"
     Friend Const Col_ID As String = "ID"
-    Friend Function cstr_d(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function cstr_d(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend WithEvents gb_Archive As New GroupBox
     Friend Const GC_COL_ELEMENTNAME As String = ""
     Friend Const GC_MSG_ENTER_DATA As String = ""
     Friend Const GC_MSG_RCD_SAVED As String = ""
-    Friend Const GC_MSG_TITLE_ERROR As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property GC_MSG_TITLE_ERROR As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Const GC_TABLE_DATA As String = ""
     Friend NotInheritable Class ModulMain
-        Public Const gfrm_Main As String = ""
+        Public Shared gfrm_Main As Object
     End Class
     Public ResDialog As System.Windows.Forms.DialogResult
     Friend Sub SetFormHelp(ByVal arg1 As Object)

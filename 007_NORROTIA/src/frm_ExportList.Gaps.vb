@@ -12,7 +12,7 @@ Partial Class frm_ExportList
         End Function
     End Class
     Friend NotInheritable Class PublicVariable
-        Public Const frmExtractMinutBM As String = ""
+        Public Shared frmExtractMinutBM As Object
         Public Const frmMain As String = ""
     End Class
     Friend NotInheritable Class wsConst

@@ -59,7 +59,7 @@ Partial Class frm_ExtractMinutBM
     Friend Sub DeleteTemplateMinutes(ByVal arg1 As Object)
     End Sub
     Friend NotInheritable Class docDefalut
-        Public Const DocPanel As String = ""
+        Public Shared DocPanel As Object
     End Class
     Public drag_SelByDragDrop As Object
     Friend dsMeet As DataSet
@@ -75,8 +75,9 @@ Partial Class frm_ExtractMinutBM
     Friend Function GetPara(ByVal arg1 As Object) As String
         Return ""
     End Function
-    Friend Function GetStringValueFromObject(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As String
-        Return ""
+    Friend Function GetStringValueFromObject(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend NotInheritable Class GlobalVariable
         Public Const GnFYear As String = ""
@@ -84,7 +85,12 @@ Partial Class frm_ExtractMinutBM
     End Class
     Friend LIST_VIEW_ATTACHED As Object
     Friend LIST_VIEW_OUTPUT_DIAGRAM As Object
-    Friend MSG_TITLE As Object
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property MSG_TITLE As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend objWDBLL As W23ACBLL.WordUtility_BLL
     Friend Sub OpenWordDoc(ByVal arg1 As Object)
     End Sub
@@ -104,5 +110,10 @@ Partial Class frm_ExtractMinutBM
     Friend Const TABLE_SCHEDULE_GRD_MAS As String = ""
     Friend Const TABLE_SCHEDULE_MAS As String = ""
     Friend Const vMasterSV As String = ""
-    Friend vMsgCaption As Object
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property vMsgCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
 End Class

@@ -12,10 +12,6 @@ Partial Class frm_FinParameterNew
     End Class
     Private Sub SetItemRow(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object, ByVal p5 As Object, ByVal p6 As Object, ByVal p7 As Object, ByVal p8 As Object)
     End Sub
-    Private Sub SetItemRow(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object, ByVal p5 As Object, ByVal p6 As Object, ByVal p7 As Object, ByVal p8 As Object)
-    End Sub
-    Private Sub SetTitleCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
-    End Sub
     Private Sub SetTitleCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
     End Sub
     Private WC2013 As Object

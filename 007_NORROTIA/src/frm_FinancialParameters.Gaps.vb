@@ -65,8 +65,11 @@ Partial Class frm_FinancialParameters
     Friend CurrentCompany As Object
     Friend Sub ReloadParameters(ParamArray args() As Object)
     End Sub
-    Friend AppOptions As Object
-    Friend Comptagen As Object
-    Friend strFrmtype As Object
-    Friend ChargeGridView As Object
+    Friend NotInheritable Class AppOptions
+        Public Shared Function GetOptions(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend Sub ChargeGridView(ParamArray args() As Object)
+    End Sub
 End Class

@@ -87,18 +87,18 @@ Partial Public Class frm_FinancialTagging
 
         ' currencyValue and currentYr are read right after each colsTotal call; the first call of
         ' a group assigns them, and each later call in the group adds to them.
-        colsTotal(GetColumnsTag("F2.1.1"), GetColumnsTag("E2.1.1"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.1.1"), GetColumnsTag("E2.1.1"), currencyValue, currentYr)
         colstotal = currencyValue
         colstotal1 = currentYr
-        colsTotal(GetColumnsTag("F2.1.2"), GetColumnsTag("E2.1.2"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.1.2"), GetColumnsTag("E2.1.2"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("F2.1.3"), GetColumnsTag("E2.1.3"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.1.3"), GetColumnsTag("E2.1.3"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
         ' Worked example: if the three F2.1 pairs leave 100, 200 and 300, F2.1 is handed 600 in
         ' colstotal, with the matching E-column sum in colstotal1.
-        colsTotal2("F2.1", colstotal, colstotal1)
+        Me.colsTotal2("F2.1", colstotal, colstotal1)
         ' colstotal2 and colstotal3 carry the F2.1 subtotal forward so that F2 can be built from
         ' both sections.
         colstotal2 = colstotal
@@ -110,29 +110,29 @@ Partial Public Class frm_FinancialTagging
 
         ' The first call of this section assigns rather than adds, so the F2.2 subtotal starts
         ' from this pair alone.
-        colsTotal(GetColumnsTag("F2.2.1"), GetColumnsTag("E2.2.1"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.2.1"), GetColumnsTag("E2.2.1"), currencyValue, currentYr)
         colstotal = currencyValue
         colstotal1 = currentYr
-        colsTotal(GetColumnsTag("F2.2.2"), GetColumnsTag("E2.2.2"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.2.2"), GetColumnsTag("E2.2.2"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("F2.2.3"), GetColumnsTag("E2.2.3"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F2.2.3"), GetColumnsTag("E2.2.3"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
         ' Continuing the example, if the F2.2 pairs leave 50, 50 and 0, F2.2 gets 100 and the
         ' running F2 total becomes 700.
-        colsTotal2("F2.2", colstotal, colstotal1)
+        Me.colsTotal2("F2.2", colstotal, colstotal1)
         colstotal2 += colstotal
         colstotal3 += colstotal1
         ' F2 receives the combined F2.1 plus F2.2 totals for both columns.
-        colsTotal2("F2", colstotal2, colstotal3)
+        Me.colsTotal2("F2", colstotal2, colstotal3)
 
-        colsTotal(GetColumnsTag("F4.1.2.1"), GetColumnsTag("E4.1.2.1"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("F4.1.2.1"), GetColumnsTag("E4.1.2.1"), currencyValue, currentYr)
         colstotal2 += currencyValue
         colstotal3 += currentYr
 
         ' colstotal2 and colstotal3 are not read after this call.
-        colsTotal2("F4.1.2", colstotal2, colstotal3)
+        Me.colsTotal2("F4.1.2", colstotal2, colstotal3)
 
 
         ' The B section adds from its very first pair, so this reset is what stops the F2.2
@@ -141,41 +141,41 @@ Partial Public Class frm_FinancialTagging
         colstotal1 = 0
 
         ' Eleven pairs, B2/A2 through b12/a12, are accumulated into the B1 total.
-        colsTotal(GetColumnsTag("B2"), GetColumnsTag("A2"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B2"), GetColumnsTag("A2"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B3"), GetColumnsTag("A3"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B3"), GetColumnsTag("A3"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B4"), GetColumnsTag("A4"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B4"), GetColumnsTag("A4"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B5"), GetColumnsTag("A5"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B5"), GetColumnsTag("A5"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B6"), GetColumnsTag("A6"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B6"), GetColumnsTag("A6"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B7"), GetColumnsTag("A7"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B7"), GetColumnsTag("A7"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B8"), GetColumnsTag("A8"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B8"), GetColumnsTag("A8"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B9"), GetColumnsTag("A9"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B9"), GetColumnsTag("A9"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B10"), GetColumnsTag("A10"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B10"), GetColumnsTag("A10"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("B11"), GetColumnsTag("A11"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("B11"), GetColumnsTag("A11"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
-        colsTotal(GetColumnsTag("b12"), GetColumnsTag("a12"), currencyValue, currentYr)
+        Me.colsTotal(GetColumnsTag("b12"), GetColumnsTag("a12"), currencyValue, currentYr)
         colstotal += currencyValue
         colstotal1 += currentYr
         ' B1 is handed the sum of all eleven pairs for both columns.
-        colsTotal2("B1", colstotal, colstotal1)
+        Me.colsTotal2("B1", colstotal, colstotal1)
 
         ' Fetched just before Insert so that only errors from this save are reported.
         webEx = BrasatiaException.BrasatiaException.getNewObject()

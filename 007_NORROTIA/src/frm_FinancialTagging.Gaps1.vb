@@ -21,8 +21,6 @@ Partial Class frm_FinancialTagging
         Public Shared DirectoryName As Object
         Public Shared SelectFile As Object
         Public Shared FilterOption As Object
-        Public Shared ExcelFile As Object
-        Public Shared PDFFIle As Object
         Public Shared filenamestartindex As Object
         Public Shared TableName_WordDocMaster As Object
         Public Shared MessageBoxHeading As Object
@@ -34,6 +32,12 @@ Partial Class frm_FinancialTagging
         Public Shared documentIndex As Object
         Public Shared IndexNumber As Object
         Public Shared DefaultIndexValue As Object
+        Public NotInheritable Class ExcelFile
+            Public Shared ToUpper As Object
+        End Class
+        Public NotInheritable Class PDFFIle
+            Public Shared ToUpper As Object
+        End Class
     End Class
     Friend Function clear_space(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -150,7 +154,14 @@ Partial Class frm_FinancialTagging
         Public Shared THREE As Object
     End Class
     Friend NotInheritable Class WIA_Common
-        Public Shared clsString As Object
+        Public NotInheritable Class clsString
+            Public Shared Function GetString(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function CStrSql(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend mPrviousYear As Object
     Friend mCurrentYear As Object
@@ -293,14 +304,18 @@ Partial Class frm_FinancialTagging
     Friend Function VlookupValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend fcRptUnitCal As Object
-    Friend fcTruncReason As Object
+    Friend fcRptUnitCal As String
+    Friend fcTruncReason As String
     Friend NotInheritable Class frmmsg
-        Public Shared Instance As Object
+        Public NotInheritable Class Instance
+            Public Shared Function getMsgByID(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend geteditvalue2 As Object
     Friend geteditvalue As Object
-    Friend fcDateTimeCal As Object
+    Friend fcDateTimeCal As String
     Friend COL_MAPELEMENTNAME2 As Object
     Friend CStringCAnd As Object
     Friend CAttributeFYear As Object
@@ -355,7 +370,9 @@ Partial Class frm_FinancialTagging
     Friend QCApplicable As Object
     Friend COL_YEAR1_VALUE As Object
     Friend NotInheritable Class FinancialTagGridView
-        Public Shared DataDGVCT As Object
+        Public NotInheritable Class DataDGVCT
+            Public Shared Name As Object
+        End Class
     End Class
     Friend BrasatiaSAACliTable As Object
     Friend RecordNo As Object
@@ -417,38 +434,38 @@ Partial Class frm_FinancialTagging
     Friend FINANCIAL_REPORT_REL_FROM As Object
     Friend Sub searchnodebydatetimecalctype(ParamArray args() As Object)
     End Sub
-    Friend fcBussAddressCal As Object
-    Friend fcContacts As Object
-    Friend fcAddress As Object
-    Friend fcPostalCode As Object
+    Friend fcBussAddressCal As String
+    Friend fcContacts As String
+    Friend fcAddress As String
+    Friend fcPostalCode As String
     Friend Sub searchnodebyaddresscalctype(ParamArray args() As Object)
     End Sub
-    Friend fcNoTruncReason As Object
-    Friend fcOpinionReason As Object
-    Friend fcqualifiedOpinionReason As Object
-    Friend fcMaterialReason As Object
+    Friend fcNoTruncReason As String
+    Friend fcOpinionReason As String
+    Friend fcqualifiedOpinionReason As String
+    Friend fcMaterialReason As String
     Friend Sub searchnodebytextblockcalctype(ParamArray args() As Object)
     End Sub
-    Friend fcOpinionPara As Object
-    Friend fcReportToWho As Object
-    Friend fcAuditorNameSign As Object
-    Friend fcReportNameSign As Object
-    Friend fcManagementNameSign As Object
-    Friend fcComplyNonFinRequirement As Object
+    Friend fcOpinionPara As String
+    Friend fcReportToWho As String
+    Friend fcAuditorNameSign As String
+    Friend fcReportNameSign As String
+    Friend fcManagementNameSign As String
+    Friend fcComplyNonFinRequirement As String
     Friend Sub searchnodebysignaturecalctype(ParamArray args() As Object)
     End Sub
-    Friend fcKeyaudit As Object
-    Friend fcKeyauditNo As Object
-    Friend fcKeyAuditorReason As Object
+    Friend fcKeyaudit As String
+    Friend fcKeyauditNo As String
+    Friend fcKeyAuditorReason As String
     Friend Sub searchnodeByKeyAuditMattersCalcType(ParamArray args() As Object)
     End Sub
-    Friend fcOpinionReasonDoubtGAGC As Object
-    Friend fcOpinionReasonDoubtGAGC2 As Object
-    Friend fcOpinionReasonOtherCase As Object
-    Friend fcOpinionReasonDisclaimer As Object
-    Friend fcOpinionReasonDisclaimer2 As Object
-    Friend fcOpinionReasonDisclaimer3 As Object
-    Friend fcOpinionReasonDisclaimer4 As Object
+    Friend fcOpinionReasonDoubtGAGC As String
+    Friend fcOpinionReasonDoubtGAGC2 As String
+    Friend fcOpinionReasonOtherCase As String
+    Friend fcOpinionReasonDisclaimer As String
+    Friend fcOpinionReasonDisclaimer2 As String
+    Friend fcOpinionReasonDisclaimer3 As String
+    Friend fcOpinionReasonDisclaimer4 As String
     Friend Sub searchnodeByTextBlockWithinTableCalcType(ParamArray args() As Object)
     End Sub
     Friend Sub searchnodebycalctype(ParamArray args() As Object)
@@ -478,23 +495,23 @@ Partial Class frm_FinancialTagging
     End Sub
     Friend Sub jmp_getTotalRow(ParamArray args() As Object)
     End Sub
-    Friend fcValidStatus As Object
+    Friend fcValidStatus As String
     Friend Function loaduomcalcattr(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend fcLen As Object
-    Friend fcCalcLen As Object
-    Friend fcNoteOption As Object
+    Friend fcLen As String
+    Friend fcCalcLen As String
+    Friend fcNoteOption As String
     Friend Sub SearchNodeByUomCalcType(ParamArray args() As Object)
     End Sub
-    Friend fcTranOption As Object
-    Friend fcNumCal As Object
+    Friend fcTranOption As String
+    Friend fcNumCal As String
     Friend Sub searchnodebynumcalctype(ParamArray args() As Object)
     End Sub
-    Friend fcDateCal As Object
+    Friend fcDateCal As String
     Friend Sub searchnodebydatecalctype(ParamArray args() As Object)
     End Sub
-    Friend fcTimeCal As Object
+    Friend fcTimeCal As String
     Friend Sub searchnodebytimecalctype(ParamArray args() As Object)
     End Sub
     Friend Function FormatAmount(ParamArray args() As Object) As Object
@@ -826,10 +843,10 @@ Partial Class frm_FinancialTagging
     End Sub
     Friend Sub jbz(ParamArray args() As Object)
     End Sub
-    Friend fcAcc2 As Object
+    Friend fcAcc2 As String
     Friend Sub getnodeattributecollection2(ParamArray args() As Object)
     End Sub
-    Friend fcAcc As Object
+    Friend fcAcc As String
     Friend Sub getnodeattributecollection(ParamArray args() As Object)
     End Sub
     Friend N2 As Object
@@ -1006,5 +1023,58 @@ Partial Class frm_FinancialTagging
     Friend Sub Add_onHead(ParamArray args() As Object)
     End Sub
     Friend Sub Cut(ParamArray args() As Object)
+    End Sub
+End Class
+
+Partial Class frm_FinancialTagging
+    ' jbo with four arguments: hands back the current-year and prior-year balances of the item
+    ' that jbn supplies, multiplied by sign (callers add them into subtotals for jbq).
+    Private Sub jbo(ByVal item As Object, ByVal sign As Integer, ByRef curBal As Double, ByRef priBal As Double)
+        curBal = 0.0
+        priBal = 0.0
+        Dim node As AdvancedDataGridView.TreeGridNode = TryCast(item, AdvancedDataGridView.TreeGridNode)
+        If node Is Nothing Then Exit Sub
+        curBal = sign * Val(NullToString(node.Cells(node.Cells.Count - 2).Value))
+        priBal = sign * Val(NullToString(node.Cells(node.Cells.Count - 1).Value))
+    End Sub
+
+    ' jbo with the node alone: no cell is active.
+    Private Sub jbo(ByVal node As AdvancedDataGridView.TreeGridNode)
+        jbo(node, Nothing)
+    End Sub
+End Class
+
+Partial Class frm_FinancialTagging
+    ' Subtotals handed to colsTotal2, by tag code.
+    Private colsTotalByTag As New Dictionary(Of String, Double())
+
+    ' The amounts of one tagged pair: the F-column value (current year) and the E-column value.
+    Private Sub colsTotal(ByVal currencyColumn As Object, ByVal yearColumn As Object, ByRef currencyValue As Double, ByRef currentYr As Double)
+        currencyValue = Val(NullToString(currencyColumn))
+        currentYr = Val(NullToString(yearColumn))
+    End Sub
+
+    ' Keeps the subtotal of a tag group (both columns).
+    Private Sub colsTotal2(ByVal tagCode As String, ByVal total As Double, ByVal total1 As Double)
+        colsTotalByTag(tagCode) = New Double() {total, total1}
+    End Sub
+
+    ' jcb called from code with the parent node and its priority: runs as a click would.
+    Private Sub jcb(ByVal node As Object, ByVal priority As Object, ByVal kcp As Object)
+        jcb(node, EventArgs.Empty)
+    End Sub
+
+    ' jbv called with the node alone: runs as the click does.
+    Private Sub jbv(ByVal node As Object)
+        jbv(node, EventArgs.Empty)
+    End Sub
+
+    Private Delegate Sub OperationCompletedDelegate()
+End Class
+
+Partial Class frm_FinancialTagging
+    ' Runs on the UI thread when bgw_Process has done its work: the grid is drawn again.
+    Private Sub OperationCompleted()
+        Me.Refresh()
     End Sub
 End Class

@@ -100,6 +100,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' tables unbuilt.
     ''' </summary>
     Public Sub SendOption()
+        Dim intTagYear As Integer, intLimitYear As Integer, blnViewContent As Boolean
         Try
             Dim objFormResizer As New FormResizer.FormResizer
 
@@ -149,6 +150,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' PCV765StartYear they stay False.
     ''' </summary>
     Private Sub ManageContextMenu() Handles Me.KeyDown
+        Dim AddDetailExist As Boolean, EditTagExist As Boolean, AddExcelExist As Boolean, FinaliseTagExist As Boolean, dsPrevYearData As DataSet
         AddDetailExist = False
         EditTagExist = False
         AddExcelExist = False
@@ -228,6 +230,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' SendOption at this point.
     ''' </summary>
     Private Sub LoadContentList()
+        Dim FinancialContent As Hashtable, FinancialContentPrevious As Hashtable, FinancialDimension As Hashtable, DimentionList As Hashtable
         FinancialContent = New Hashtable
         FinancialContent.Add(FinancialTag_ContentNo, "")
         FinancialContent.Add(FinancialTag_ContentRef, "")
@@ -283,6 +286,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' own copy.
     ''' </summary>
     Private Sub LoadContentHiddenInformation()
+        Dim ContentHiddenList As Hashtable
         'Content list for getting hidden and link information
         ContentHiddenList = New Hashtable
         ContentHiddenList.Add(FinancialTag_HiddenInfo, "")
@@ -305,6 +309,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' empty value.
     ''' </summary>
     Private Sub LoadFacialItemList()
+        Dim FacialItem As Hashtable
         FacialItem = New Hashtable
         FacialItem.Add(FinancialTag_SmallNoSingleDecimal, "")
         FacialItem.Add(FinancialTag_SmallNo2Decimal, "")
@@ -343,6 +348,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' earlier values.
     ''' </summary>
     Public Sub LoadSettings()
+        Dim objAutofillBLL As W23ACBLL.AutofillDetail_BLL, AfCol As Integer, AfSheet As Integer, AfMax As Integer
         objAutofillBLL = New W23ACBLL.AutofillDetail_BLL
         Dim dsSettings As DataSet = objAutofillBLL.GetData(CompanyID)
         If dsSettings IsNot Nothing Then

@@ -393,9 +393,9 @@ Partial Public Class frm_Form17
         If Not BackgroundWorker1.CancellationPending Then
 
             If Me.InvokeRequired Then
-                Dim objAsync As Object = Me.Invoke(New delgTASK((AddressOf SaveForm17)))
+                Dim objAsync As Object = Me.Invoke(New delgTASK(AddressOf SaveForm17))
             Else
-                Me.BeginInvoke(New delgTASK((AddressOf SaveForm17)))
+                Me.BeginInvoke(New delgTASK(AddressOf SaveForm17))
             End If
         End If
     End Sub

@@ -58,9 +58,9 @@ Partial Class frm_Form17
     Private SharedCOMPANY_ID As Object
     Private SharedUID As Object
     Private TOCXBRLLOCATION_COMMON As Object
-    Friend WithEvents Tab_AdCode As New TabPage
-    Friend WithEvents Tab_Chartedas As New TabPage
-    Friend WithEvents Tab_InvestorType As New TabPage
+    Private Const Tab_AdCode As String = "Tab_AdCode"
+    Private Const Tab_Chartedas As String = "Tab_Chartedas"
+    Private Const Tab_InvestorType As String = "Tab_InvestorType"
     Private Table_Form17 As Object
     Private Function Validate_Char_Day_Month_Year(ByVal p1 As Object) As Object
         Return Nothing

@@ -36,7 +36,7 @@ Partial Class frm_Form18
         Public Shared Column_Designation_Designation_ID As Object
         Public Shared KeyCode_Esc As Object
         Public Shared Column_Form66_Roc_Address_ID As Object
-        Public Shared Single As Object
+        Public Shared [Single] As Object
         Public Shared RecordNotFound66_OneRoc As Object
         Public Shared MasterCode_CompanyMas_Add As Object
     End Class
@@ -201,4 +201,21 @@ Partial Class frm_Form18
     Private x_NER As Object
     Private x_vero As Object
     Private x_vuoto As Object
+End Class
+Partial Class frm_Form18
+    ''' <summary>
+    ''' Load direction for a text box: reads ds_Form18_2 the way the picker loader does, the text
+    ''' from DataInput1 and the ID into the Tag.
+    ''' </summary>
+    Private Sub hpz(ByVal lbx As System.Windows.Forms.Label, ByVal txt As System.Windows.Forms.TextBox)
+        If Not Me.ds_Form18_2 Is Nothing Then
+            If Not Me.ds_Form18_2.Tables("data") Is Nothing Then
+                Dim f As DataRow() = Me.ds_Form18_2.Tables("data").Select("fbs_cd = " & "'" & lbx.Tag & "'")
+                If f.Length > 0 Then
+                    txt.Text = CStr(If(IsDBNull(f(0)("DataInput1")), "", f(0)("DataInput1"))).Trim
+                    txt.Tag = StrDir(f(0)("ele_name"), "Tag")
+                End If
+            End If
+        End If
+    End Sub
 End Class

@@ -18,11 +18,17 @@ Partial Class frm_Form1A
     Friend ActivVha As Object
     Friend Sub Afficher_Form1A_NonBloquant(ByVal arg1 As Object)
     End Sub
-    Friend Function aGiaTri(ByVal arg1 As Object, ByVal arg2 As Object) As String
-        Return ""
+    Friend Function aGiaTri(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Const anivcliente2 As String = ""
-    Friend Const ApplicationTitle As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property ApplicationTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Sub aTruong_btl_1()
     End Sub
     Friend WithEvents btn_Address_to_reg_office As New Button
@@ -70,8 +76,9 @@ Partial Class frm_Form1A
     End Class
     Friend Sub fn_After_Save()
     End Sub
-    Friend Function fn_IsNull(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function fn_IsNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Sub fn_Set_Address_Details()
     End Sub
@@ -179,8 +186,9 @@ Partial Class frm_Form1A
     Friend WithEvents rdoGSMExemption_NoInformation As New RadioButton
     Friend WithEvents rdoGSMExemption_Notified As New RadioButton
     Friend WithEvents rdoGSMExemption_NotNotified As New RadioButton
-    Friend Function RemoveNonPrintable(ByVal arg1 As Object) As String
-        Return ""
+    Friend Function RemoveNonPrintable(ByVal text As Object) As String
+        If text Is Nothing OrElse IsDBNull(text) Then Return ""
+        Return New String(CStr(text).Where(Function(ch) Not Char.IsControl(ch)).ToArray())
     End Function
     Friend Sub Remplire_CodeComp()
     End Sub

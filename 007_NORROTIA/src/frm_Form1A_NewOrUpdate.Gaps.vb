@@ -1,8 +1,6 @@
 ' Members that the pieces of frm_Form1A_NewOrUpdate use and no piece declares, written from their callers.
 Partial Class frm_Form1A_NewOrUpdate
-    Friend NotInheritable Class MDI_FormList
-        Public Shared frmForms1A As Object
-    End Class
+    Friend MDI_FormList As Object
     Friend message_titel As Object
     Friend Function CheckStatu(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)

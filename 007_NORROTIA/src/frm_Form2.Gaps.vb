@@ -3,19 +3,15 @@ Partial Class frm_Form2
     Friend Function F2DE0CB(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend NotInheritable Class dp_listview_Form2_SecuritiesAllottedCash
-        Public Shared Items As Object
+    Friend dp_listview_Form2_SecuritiesAllottedCash As Object
+    Friend NotInheritable Class glb
+        Public Shared MSG As Object
     End Class
-    Friend Function glb(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Cmn As Object
-    Friend Function m_Value(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function m_Total(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    Friend NotInheritable Class Cmn
+        Public Shared Function NZ(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
     Friend lblCheck As Object
     Friend NotInheritable Class CommonFunc
         Public Shared Function NzValue(ParamArray args() As Object) As Object

@@ -3,7 +3,7 @@ Partial Class frm_Form23_NewOrUpdate
     Friend Sub AutoFitColumnWidth(ByVal arg1 As Object)
     End Sub
     Friend NotInheritable Class ENMR
-        Public Const Resource_Err_Info As String = ""
+        Public Shared Resource_Err_Info As Object
     End Class
     Friend frm_menu23AC_xbrl As Object
     Friend NotInheritable Class GlobalVar

@@ -65,3 +65,10 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
     Private r035 As Object
     Private stm As Object
 End Class
+Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
+    ''' <summary>Options a button carries in its Tag: force-quit flag or the panel it locks.</summary>
+    Friend Class clsKeyOpt
+        Public KeyForceQuit As Integer
+        Public panelname As Panel
+    End Class
+End Class

@@ -145,3 +145,6 @@ Partial Class frm_Form32
     Private strError_Name As Object
     Private sw23a As Object
 End Class
+Partial Class frm_Form32
+    Private Delegate Sub LoadDataDelegate()
+End Class

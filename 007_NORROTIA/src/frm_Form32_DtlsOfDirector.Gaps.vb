@@ -3,8 +3,14 @@ Partial Class frm_Form32_DtlsOfDirector
     Friend Function GetVal(ByVal arg1 As Object, ByVal arg2 As Object) As String
         Return ""
     End Function
-    Friend Const gMessageCaption As String = ""
-    Friend Function IsValidDIN(ByVal arg1 As Object) As Boolean
-        Return False
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property gMessageCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+    Friend Function IsValidDIN(ByVal din As Object) As Boolean
+        ' A DIN is eight digits.
+        Return din IsNot Nothing AndAlso System.Text.RegularExpressions.Regex.IsMatch(CStr(din).Trim, "^\d{8}$")
     End Function
 End Class

@@ -16,10 +16,17 @@ Partial Class frm_Form32_IntrstInOthrEntities
         Public Shared DirDIN As Object
     End Class
     Friend NotInheritable Class frm_Form32_LstEntt
-        Public Shared Details_32_LstEntt As Object
         Public Shared Function OE_delData(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
+        Public NotInheritable Class Details_32_LstEntt
+            Public Shared Function Focus(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function Rows(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
     End Class
     Friend NotInheritable Class enumRetDetail
         Public Shared CORP_ID As Object

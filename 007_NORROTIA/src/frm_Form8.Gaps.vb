@@ -32,25 +32,32 @@ Partial Class frm_Form8
         Public Shared fld_NameCatRef_No As Object
         Public Shared Wrn_FrmSerNo As Object
     End Class
-    Friend Function TAB_Compl_Yiel(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function Titre2(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function VZ(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function ConstTable(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function StringTable(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    Friend TAB_Compl_Yiel As Object
+    Friend Titre2 As Object
+    Friend VZ As Object
+    Friend NotInheritable Class ConstTable
+        Public Shared Function GetInt(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
+    Friend NotInheritable Class StringTable
+        Public Shared Function GetString(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
     Friend __ncb496541ddb528b03ee3e2b5 As Object
     Friend NotInheritable Class gs
-        Public Shared ea As Object
-        Public Shared dy As Object
+        Public NotInheritable Class ea
+            Public Shared Function aazp(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function vxv(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
+        Public NotInheritable Class dy
+            Public Shared vvs As Object
+        End Class
     End Class
     Friend txb_Name7And5_DetailNewAsset As Object
     Friend txb_Name7And5_DetailDate As Object
@@ -65,17 +72,21 @@ Partial Class frm_Form8
         Public Shared MsgDelGoodAccess As Object
         Public Shared MSG_th8 As Object
     End Class
-    Friend GetBasicCnt As Object
+    Friend NotInheritable Class GetBasicCnt
+        Public Shared dsFrm25_State As Object
+        Public Shared dsFrm25_District As Object
+        Public Shared Function vtf_GetExciseCode(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
     Friend ds_Designation As Object
-    Friend mDateNum1 As Object
-    Friend mDateNum2 As Object
     Friend txb_FundCrType_Val As Object
     Friend rdo_FundCrDesition_One As Object
     Friend cmb_FundCrObject As Object
-    Friend obj_XmlStructureMas As Object
+    Friend obj_XmlStructureMas As W23ACBLL.XmlStructureMas_BLL
     Friend ds_Form18District As Object
     Friend gn_CurrentRow As Object
-    Friend obj_DesignationMaster As Object
+    Friend obj_DesignationMaster As W23ACBLL.DesignationMaster
     Friend NotInheritable Class FunUtil
         Public Shared Function STR_Trim(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -89,9 +100,6 @@ Partial Class frm_Form8
     Friend Sub DeleteGridDetailNew(ParamArray args() As Object)
     End Sub
     Friend btn_Name7And21_Insert As Object
-    Friend Function gn_Form8_ID(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
     Friend PRECISER As Object
     Friend Sub dhc(ParamArray args() As Object)
     End Sub
@@ -119,18 +127,18 @@ Partial Class frm_Form8
     End Sub
     Friend Sub GridDocNew(ParamArray args() As Object)
     End Sub
-    Friend Sub dcDTPctNtdTitle(ParamArray args() As Object)
-    End Sub
+    Friend dcDTPctNtdTitle As Object
     Friend dcDTPctNtdCompany As Object
-    Friend Excisenumber As Object
-    Friend Delete_both_form As Object
-    Friend Sub gs_FrmType(ParamArray args() As Object)
+    Friend Sub Excisenumber(ParamArray args() As Object)
     End Sub
-    Friend gs_ExciseCode As Object
-    Friend Loadcombo As Object
+    Friend Sub Delete_both_form(ParamArray args() As Object)
+    End Sub
+    Friend Sub Loadcombo(ParamArray args() As Object)
+    End Sub
     Friend Sub LoadTitleFirm(ParamArray args() As Object)
     End Sub
-    Friend math_district As Object
+    Friend Sub math_district(ParamArray args() As Object)
+    End Sub
     Friend dcPctNtdTitle As Object
     Friend dcPctNtdCompany As Object
     Friend Function aapm(ParamArray args() As Object) As Object
@@ -142,10 +150,13 @@ Partial Class frm_Form8
     Friend ERROR_TEXT_NUM_SIRET_CINUM As Object
     Friend PRE_ANU_TON_LIV_POMME As Object
     Friend FORMAT_PERIODE_NON_PRECISER As Object
+    Friend DUPLICATA As Object
     Friend CHAMP_R_S As Object
     Friend SVP_CHOISIR_CHAMP_LD As Object
     Friend SVP_CHOISIR_CHAMP_SA As Object
-    Friend NzValeur As Object
+    Friend Function NzValeur(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
     Friend CGR_CODE_ASSU As Object
     Friend ENTRER_LE_CODE_DE_FIDELITE_DU_PRODUCTEUR As Object
     Friend VU As Object

@@ -9,7 +9,12 @@ Partial Class frm_FormGNL2_NewOrUpdate
     Friend Sub LvWdCleaner(ByVal arg1 As Object)
     End Sub
     Friend mdi_Main As Object
-    Friend Const vg_MsgBoxTitle As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property vg_MsgBoxTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend vg_Ndos As Object
     Friend vg_period As Object
 End Class

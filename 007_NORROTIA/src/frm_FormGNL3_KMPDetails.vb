@@ -578,6 +578,7 @@ Public Class frm_FormGNL3_KMPDetails
 
     Private Sub btn_DirMas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                          Handles btn_DirMas.Click
+        Dim frmDirectorMas As Frm_DirectorMas
         ' The flag is True only for the duration of the modal dialog and is passed to the director
         ' form with the director id.
         fcb_ConsentFileupload = True

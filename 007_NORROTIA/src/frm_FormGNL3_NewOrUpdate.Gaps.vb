@@ -10,7 +10,7 @@ Partial Class frm_FormGNL3_NewOrUpdate
     End Class
     Friend NotInheritable Class GlobalVariableCs
         Public Const WinForm As String = ""
-        Public Const frm_formGNL3 As String = ""
+        Public Shared frm_formGNL3 As Object
     End Class
     Friend NUM_ZERO As Object
     Friend rangeChoisi As Object
@@ -19,7 +19,12 @@ Partial Class frm_FormGNL3_NewOrUpdate
             Return ""
         End Function
     End Class
-    Friend Const registrationMessageTitle As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property registrationMessageTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend STR_Arial As Object
     Friend Const STR_CONFIRM_DELETE_FISCAL_YEAR As String = ""
     Friend Const STR_FISCALYEAR_CAN_NOT_DELETE As String = ""

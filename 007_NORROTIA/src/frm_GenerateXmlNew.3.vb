@@ -17,6 +17,7 @@ Partial Public Class frm_GenerateXmlNew
     Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
 
     Sub SendOption(ByVal Frmtype As String)
+        Dim ArrCInApproval As ArrayList
         parVal.SetFormStyle(Me)
         ' frmid and strFormtype are set here and read later by LoadformData and LoadPrevformData,
         ' so this method has to run before any of the loaders.
@@ -39,6 +40,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Private Sub LoadCompanyData()
+        Dim objCom As W23ACBLL.CompanyMaster, objComData As Object
         objCom = New W23ACBLL.CompanyMaster
         objComData = objCom.GetCompanydata(Srch.Cin)
         ' objXLsDesg is cleared here; LoadMasterData creates a new DesignationMaster in it when it
@@ -95,6 +97,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' cmbStateId.
     ''' </summary>
     Private Sub LoadDistrictData()
+        Dim objXmlStructure As W23ACBLL.XmlStructureMas_BLL
         objXmlStructure = New W23ACBLL.XmlStructureMas_BLL
         objXLsNewdtblst = objXmlStructure.GetData_Form18_District()
         objXmlStructure = Nothing
@@ -154,6 +157,7 @@ Partial Public Class frm_GenerateXmlNew
 
 #Region "LOAD MasterData"
     Public Sub loadauditor()
+        Dim objXMLAuditordt As Object
         objXMLNew = New W23ACBLL.XMLdata_BLL
         objXMLAuditordt = objXMLNew.GetDataauditor(Srch.Cin)
         objXMLNew = Nothing
@@ -163,6 +167,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' FillGridBAlSheetPrev.
     ''' </summary>
     Public Sub LoadMasterData()
+        Dim ObjXLsDesgdt As Object
 
         objXMLNew = New W23ACBLL.XMLdata_BLL
         objXMLLsNewdt = objXMLNew.GetData(Srch.Cin)
@@ -187,6 +192,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Private Sub LoadPrevformData()
+        Dim ObjGenInfld_Prev As Object
         objGenInfo = New W23ACBLL.GeneralInfo_BLL
         ' The previous period is looked up with frmid minus one; the signing data for that key
         ' goes to ObjGenInfldsignPrev, which UpdateGridviewCellPrev reads.
@@ -203,6 +209,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Public Sub LoadformData()
+        Dim ObjGenInfld_Bs_Brd As Object, ObjGenInfldsign As Object
         objGenInfo = New W23ACBLL.GeneralInfo_BLL
         ' The current-period data goes into ObjGenInfld_Bs_Brd and ObjGenInfldsign; the grid fills
         ' below run after the fetch.

@@ -440,7 +440,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' </summary>
     Dim WF_Exit As frm_wait
     Dim XMLdata As XMLdata_BLL
-    Dim _ObjDesignationMaster As DesignationMaster
+    Dim _ObjDesignationMaster As W23ACBLL.DesignationMaster
     Dim General_BLL As GeneralInfo_BLL
     ''' <summary>
     ''' A DataSet holds its tables by index and by name. Reading Tables(0) or Tables("name") on a

@@ -1,7 +1,24 @@
 ' Members that the pieces of frm_ImportExitNewCase use and no piece declares, written from their callers.
 Partial Class frm_ImportExitNewCase
-    Friend Function xbrlsharedClass(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend oBrasatiaK4ESRZ As Object
+    Friend NotInheritable Class xbrlsharedClass
+        Public NotInheritable Class clsXBRL
+            Public Shared Function getXBCode(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function GetString(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function CheckNull(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+            Public Shared Function EscapeString(ParamArray args() As Object) As Object
+                Return If(args.Length > 0, args(0), Nothing)
+            End Function
+        End Class
+    End Class
+    Friend NotInheritable Class oBrasatiaK4ESRZ
+        Public Shared intProductId As Object
+        Public Shared strClientName As Object
+        Public Shared intYear As Object
+    End Class
 End Class

@@ -277,6 +277,7 @@ Public Class frm_LogIN
         strstring = Nothing
     End Sub
     Private Sub AddInfo(ByVal cocode As Integer)
+        Dim strPatCode As Object
         Dim DR() As DataRow
         DR = dsCompany.Tables("COMPANY").Select("COCODE=" & CStr(cocode))
         If DR.Length > 0 Then
@@ -333,6 +334,7 @@ Public Class frm_LogIN
     End Sub
 
     Private Sub btn_NewComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NewComp.Click
+        Dim CompanyCreateFlg As Frm_CompanyMas
         Me.Hide()
         CompanyCreateFlg = New Frm_CompanyMas
         CompanyCreateFlg.SendOption(1, False)

@@ -7,17 +7,7 @@ Partial Class frm_Panelleft
         Public Shared ConDelete As Object
         Public Shared ConRename As Object
     End Class
-    Friend NotInheritable Class wrd_Document
-        Public Shared Function OpenDocument(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-        Public Shared Function SaveDocumentResolutionMaster(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-        Public Shared Function ClearWordDocument(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-    End Class
+    Friend wrd_Document As Object
     Friend NotInheritable Class Enm_bytdata
         Public Shared TableName As Object
         Public Shared ID As Object

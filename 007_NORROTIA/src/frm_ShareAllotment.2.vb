@@ -81,6 +81,7 @@ Partial Class frm_ShareAllotment
     Friend WithEvents cmdclose As System.Windows.Forms.Button
 
     Public Sub Sendoption(ByVal FrmType As String, ByVal prmSBdMeetId As Integer)
+        Dim mSBdMeetId As Object, mstrQuery As String
         ' Styling is applied first, before any data is loaded into the controls.
         modGeneral.SetFormStyle(Me)
         ' The meeting id is stored before LoadAllotment is called, so any read of mSBdMeetId

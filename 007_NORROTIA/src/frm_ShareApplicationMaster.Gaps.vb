@@ -1,61 +1,41 @@
 ' Members that the pieces of frm_ShareApplicationMaster use and no piece declares, written from their callers.
 Partial Class frm_ShareApplicationMaster
-    Friend vObjException As Object
-    Friend vDsApplicantMas As Object
+    Friend vDsApplicantMas As DataSet
     Friend gfrmShareAllotmentList As frm_ShareAllotmentList
     Friend gfrmShareAllotment As frm_ShareAllotment
-    Friend vObjApplicantMas_BLL As W23ACBLL.ShareAppMas_BLL
+    Friend vObjApplicantMas_BLL As W23ACBLL.ApplicantMas_BLL
     Friend CNT_DOUBLE_DOT As Object
     Friend Function GetValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function WF_FormName(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend vDsShareApp_Master As Object
-    Friend Function CommonOpr(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    Friend WF_FormName As Object
+    Friend NotInheritable Class CommonOpr
+        Public Shared Function ConvertToString(ParamArray args() As Object) As Object
+            Return If(args.Length > 0, args(0), Nothing)
+        End Function
+    End Class
     Friend Sub BindGridforGrid(ParamArray args() As Object)
     End Sub
-    Friend Function vflg_ShareAppMas(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function vObjDirectorMaster(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function vObjShareAppMas_BLL(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    Friend vObjDirectorMaster As W23ACBLL.DirectorMaster
+    Friend vObjShareAppMas_BLL As W23ACBLL.ShareAppMas_BLL
     Friend CNT_INITIAL_VAL_0_INTARGE As Object
     Friend Sub ClearMemberDetails(ParamArray args() As Object)
     End Sub
-    Friend Function vconst_lbl_Add_NT1_Details(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function enumCombo(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend vDsDirectorMaster As Object
-    Friend Function vObjShareAllotment_MBP1_BLL(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function vDsAuthCapital(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend vObjAuthCapital_BLL As Object
-    Friend vDsIssuedCapital As Object
-    Friend vObjIssuedCapitalMaster_BLL As Object
-    Friend Function vpub_FormAction(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function cmd_search(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function Fill_cbo_CAtegoryForShare(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend vObjXmlStructureMap_BLL As Object
+    Friend vconst_lbl_Add_NT1_Details As Object
+    Friend NotInheritable Class enumCombo
+        Public Shared DirectorApplicant As Object
+        Public Shared FindingAppType As Object
+        Public Shared ServiceType As Object
+        Public Shared DirectorApplicantNT1 As Object
+    End Class
+    Friend vObjShareAllotment_MBP1_BLL As W23ACBLL.ShareAllotment_MBP1_BLL
+    Friend vObjAuthCapital_BLL As W23ACBLL.AuthCapital_BLL
+    Friend vObjIssuedCapitalMaster_BLL As W23ACBLL.IssuedCapitalMaster_BLL
+    Friend Sub cmd_search(ParamArray args() As Object)
+    End Sub
+    Friend Sub Fill_cbo_CAtegoryForShare(ParamArray args() As Object)
+    End Sub
+    Friend vObjXmlStructureMap_BLL As W23ACBLL.XmlStructureMas_BLL
     Friend tbl_ApplicantMas As Object
     Friend Function FORMAT_SRV_CONT(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -71,30 +51,13 @@ Partial Class frm_ShareApplicationMaster
     Friend Sub ShowMemberDetails(ParamArray args() As Object)
     End Sub
     Friend imaster As Object
-    Friend vflg_FormCallType As Object
-    Friend vflg_common_ID As Object
     Friend KMOM_ITR_Document_Master As Object
-    Friend Function vflg_KMOM_ITR_Document_Master(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend NotInheritable Class vflg_IsReadMode
-        Public Shared [Text] As Object
-    End Class
-    Friend vflg_IsUpdateMode As Object
-    Friend Sub vflg_IsAddMode(ParamArray args() As Object)
+    Friend Sub filAllData(ParamArray args() As Object)
     End Sub
-    Friend Function vflg_SaveClick(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend filAllData As Object
-    Friend Function dirList(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
-    Friend Function Add_Flag(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    Friend Sub dirList(ParamArray args() As Object)
+    End Sub
+    Friend Add_Flag As Object
     Friend ACTION_EDIT As Object
-    Friend vflg_md_Share_ID As Object
     Friend tbl_ApplicantMas_DIN As Object
     Friend ACTION_ADD As Object
     Friend CNT_ATAI_1_INTARGE As Object
@@ -121,44 +84,48 @@ Partial Class frm_ShareApplicationMaster
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend CN_Value As Object
+    Friend Sub Date_Search_Type(ParamArray args() As Object)
+    End Sub
     Friend Sub Construct_Search_Grid(ParamArray args() As Object)
     End Sub
     Friend ACTION_VIEW As Object
-    Friend FillDetailsOnEditMode As Object
-    Friend Sub ACTION_SAVE_DRAFT(ParamArray args() As Object)
+    Friend Sub FillDetailsOnEditMode(ParamArray args() As Object)
     End Sub
+    Friend ACTION_SAVE_DRAFT As Object
     Friend vconst_SaveAsDraft As Object
     Friend ACTION_SAVE As Object
-    Friend Sub vconst_SaveMode(ParamArray args() As Object)
-    End Sub
+    Friend vconst_SaveMode As Object
     Friend ACTION_CANCEL As Object
-    Friend Sub ACTION_CLOSE(ParamArray args() As Object)
+    Friend ACTION_CLOSE As Object
+    Friend Sub CmpName_Show_For_Company_Detail(ParamArray args() As Object)
     End Sub
-    Friend CmpName_Show_For_Company_Detail As Object
-    Friend Sub cmb_CompanyCategory(ParamArray args() As Object)
-    End Sub
+    Friend cmb_CompanyCategory As Object
     Friend Sub fill_cmb_CompanyCategory(ParamArray args() As Object)
     End Sub
-    Friend Sub Cache(ParamArray args() As Object)
-    End Sub
-    Friend Sub CmpListQutObjcache(ParamArray args() As Object)
-    End Sub
+    Friend Function Cache(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
     Friend cmb_CmpListQut As Object
-    Friend fill_cmb_CmpListQut As Object
+    Friend Sub fill_cmb_CmpListQut(ParamArray args() As Object)
+    End Sub
     Friend Sub FillDirector_of_Father(ParamArray args() As Object)
     End Sub
-    Friend fill_lv_ApplicantDetails_NT1 As Object
-    Friend fill_lv_IssuedCapitalDetail As Object
+    Friend Sub fill_lv_ApplicantDetails_NT1(ParamArray args() As Object)
+    End Sub
+    Friend Sub fill_lv_IssuedCapitalDetail(ParamArray args() As Object)
+    End Sub
     Friend Sub fill_lv_ShareTransfer(ParamArray args() As Object)
     End Sub
-    Friend vDsxmlstructure As Object
     Friend tbl_ApplicantMas_Pri_Id As Object
-    Friend Sub tbl_ApplicantMas_ApplicantName(ParamArray args() As Object)
-    End Sub
-    Friend CmpFilter As Object
+    Friend tbl_ApplicantMas_ApplicantName As Object
+    Friend Function CmpFilter(ParamArray args() As Object) As Object
+        Return If(args.Length > 0, args(0), Nothing)
+    End Function
     Friend tbl_ApplicantMas_CompanyId As Object
     Friend tbl_ApplicantMas_PAN As Object
-    Friend DisposetheForm As Object
+    Friend tbl_ApplicantMas_SNo As Object
+    Friend Sub DisposetheForm(ParamArray args() As Object)
+    End Sub
     Friend CNT_ITEM_CELL_PRIORITY_NAME As Object
     Friend CNT_ITEM_CELL_PRIORITY_CODE As Object
     Friend CNT_DATATYPE_NUMERIC As Object

@@ -2,7 +2,12 @@
 Partial Class frm_SharePaymentDetail
     Friend Sub __fillAllotmentStatusGrid(ByVal arg1 As Object)
     End Sub
-    Friend Const ABdefaultcaption As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property ABdefaultcaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Ahh_ResolutionDate As Object
     Friend Const ALTERNATIVE_LIST_CateTypeId As String = ""
     Friend bln_Update_Mode As Boolean
@@ -77,12 +82,13 @@ Partial Class frm_SharePaymentDetail
         Public Const trueValue As String = ""
     End Class
     Friend NotInheritable Class clsMbp1Shareholder
-        Public Const enmAction As String = ""
+        Public Shared enmAction As Object
     End Class
     Friend Sub Cmb_Load()
     End Sub
-    Friend Function ConvertNull(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function ConvertNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend Sub dgv_SetHeadding()
     End Sub
@@ -241,6 +247,6 @@ Partial Class frm_SharePaymentDetail
     Friend Const TBLRCPT3_category As String = ""
     Friend Const TBLRCPT3_prtflo As String = ""
     Friend NotInheritable Class ucrShareCapitalFormat
-        Public Const ShareClass As String = ""
+        Public Shared ShareClass As Object
     End Class
 End Class

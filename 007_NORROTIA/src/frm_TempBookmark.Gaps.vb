@@ -3,7 +3,9 @@ Partial Class frm_TempBookmark
     Friend NotInheritable Class frm_mainAC
         Public Shared vso As Object
         Public Shared vsq As Object
-        Public Shared mdimain As Object
+        Public NotInheritable Class mdimain
+            Public Shared GradientPanel2 As Object
+        End Class
     End Class
     Friend NotInheritable Class FilePath
         Public Shared Ext_doc As Object

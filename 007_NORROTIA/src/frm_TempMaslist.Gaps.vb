@@ -8,11 +8,7 @@ Partial Class frm_TempMaslist
         Public Shared ShowMessage As Object
         Public Shared msg_del As Object
     End Class
-    Friend NotInheritable Class OptionMode
-        Public Shared All As Object
-        Public Shared Edit As Object
-        Public Shared ImportMas As Object
-    End Class
+    Friend OptionMode As Object
     Friend frm_left As frm_Panelleft
     Friend from_toob As frm_TempBookmark
     Friend frm_leftMinut As frm_PanelleftMinut

@@ -85,6 +85,7 @@ Public Class frm_VariableFormatSetting
         FillFormatSetting()
     End Sub
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Dim gIntTextFormat As Object, gStrDateFormat As Object, gStrTimeFormat As Object
         If CheckValidation() Then
             FORMAT_ERROR = BrasatiaException.BrasatiaException.getNewObject()
             m_WordUtilBll = New WordUtility_BLL

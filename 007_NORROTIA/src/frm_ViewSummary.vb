@@ -193,6 +193,7 @@ Public Class frm_ViewSummary
 
     End Sub
     Private Sub lvw_Errorlist_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvw_Errorlist.DoubleClick
+        Dim VarfrmCurrPreTaxComparison As frm_CurrPreTaxComparison
         Dim strfrmname As String
         ' Does nothing when no row is selected.
         If lvw_Errorlist.SelectedItems.Count > 0 Then

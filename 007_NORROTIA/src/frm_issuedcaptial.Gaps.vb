@@ -36,7 +36,7 @@ Partial Class frm_issuedcaptial
         End Function
     End Class
     Friend NotInheritable Class clsUserMessage
-        Public Const ENU_DDL_VALUE As String = ""
+        Public Shared ENU_DDL_VALUE As Object
         Public Shared Function GetDefaultDropdownMessage(ParamArray args() As Object) As String
             Return ""
         End Function
@@ -80,7 +80,12 @@ Partial Class frm_issuedcaptial
     End Function
     Public GradientPanel1 As UIComponents.GradientPanel
     Friend InfoRecordId As Object
-    Friend Const InfoValidationCaption As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property InfoValidationCaption As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend NULLid As Object
     Friend Sub pn_sub_GetTotal()
     End Sub

@@ -21,6 +21,7 @@ Public Class frm_selectFormat
     ''' Otherwise it only focuses the open window.
     ''' </summary>
     Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click
+        Dim objFinParameter As frm_FinParameter, objFinParameterNew As frm_FinParameterNew, objFinancialParameters As frm_FinancialParameters
         'frmfinancialparameter
         If opn = glbFine Then
             ' rb_Normal starts checked and both buttons share GroupBox1, so one of the two is
@@ -96,6 +97,7 @@ Public Class frm_selectFormat
     ''' dialog, so the caller has to.
     ''' </summary>
     Public Sub Balmcesheet()
+        Dim objFinancialParameNew As frm_FinancialParameNew
         If objFinancialParameNew Is Nothing Then
             objFinancialParameNew = New frm_FinancialParameNew()
             objFinancialParameNew.MdiParent = frmMainMdi

@@ -37,7 +37,6 @@ Public NotInheritable Class Constants
     Public Const layoutFilePath As String = "\Layout\"
     Public Const strFileName As String = "Form_MGT_7_"
     Public Const strPDF As String = ".pdf"
-    Public Const strPdf As String = "Save PDF"
     Public Const strPdfFilter As String = "PDF files (*.pdf)|*.pdf"
 
     ' Share-folio screen states and button texts

@@ -205,5 +205,34 @@ Module GlobalModule
             mAcnCertDocBorPath = vfPath
         End Set
     End Property
+
+    ' The caption of the share and deposit screens, and the company and year they work on.
+    Public ReadOnly Property ERR_TITLE As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+
+    Public ReadOnly Property AppTitle As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
+
+    Public ReadOnly Property Conn As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+
+    Public ReadOnly Property ConnectionString As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+
+    Public Function GetRegisterId() As Integer
+        Return A.dy.GetFyear()
+    End Function
 End Module
 End Namespace

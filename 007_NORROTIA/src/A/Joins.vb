@@ -7,7 +7,7 @@
 Namespace Global.A
 
     Friend Module ea
-        Friend Function vxv(ByVal value As Object, ByVal defaultValue As Object) As Object
+        Friend Function vxv(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             Return WebControlCS.UtilHelper.CheckNull(value, defaultValue)
         End Function
 

@@ -64,7 +64,38 @@ Public Module FormHelpers
         Return CheckValue(value, defaultValue)
     End Function
 
+    ''' <summary>The stored text decrypted with the key (CODEC1 holds the scheme).</summary>
+    Public Function Decrypt(ByVal value As Object, ByVal key As String) As String
+        Return CODEC1.Decrypt(NullToString(value), key)
+    End Function
+
+    ''' <summary>The financial year worked on (Brasatia's FormUtil holds it).</summary>
+    Public ReadOnly Property FinYear As Integer
+        Get
+            Return Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
+        End Get
+    End Property
+
+    Public ReadOnly Property CurrentYear As Integer
+        Get
+            Return Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
+        End Get
+    End Property
+
 End Module
+
+''' <summary>The common set-up of an entry screen, called as FormStyle.X.</summary>
+Public NotInheritable Class FormStyle
+
+    Public Shared Sub SetFormStyle(ByVal frm As Form)
+        Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+    End Sub
+
+    Public Shared Sub Apply(ByVal frm As Form)
+        Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+    End Sub
+
+End Class
 
 ''' <summary>Names the AOC-4 screens call as Global_Renamed.X: the message caption and the company.</summary>
 Public NotInheritable Class Global_Renamed

@@ -15,6 +15,12 @@ Public Module NullHelpers
         Return value.ToString()
     End Function
 
+    ''' <summary>Nothing and DBNull give the default text; anything else its text.</summary>
+    Public Function NullToString(ByVal value As Object, ByVal defaultValue As String) As String
+        If IsMissing(value) Then Return defaultValue
+        Return value.ToString()
+    End Function
+
     Public Function NullToStr(ByVal value As Object) As String
         Return NullToString(value)
     End Function
@@ -45,6 +51,21 @@ Public Module NullHelpers
 
     Public Function GetString(ByVal value As Object) As String
         Return NullToString(value)
+    End Function
+
+    Public Function GetDataValue(ByVal value As Object) As String
+        Return NullToString(value)
+    End Function
+
+    ''' <summary>The whole number the value holds; a missing or non-numeric value gives the default.</summary>
+    Public Function GetInteger(ByVal value As Object, ByVal defaultValue As Object) As Integer
+        If IsMissing(value) OrElse Not IsNumeric(value) Then Return CInt(Val(NullToString(defaultValue)))
+        Return CInt(value)
+    End Function
+
+    ''' <summary>Plain stand-in: the numbers the screens read by id are hidden; each is 0.</summary>
+    Public Function GetInteger(ByVal id As Integer) As Integer
+        Return 0
     End Function
 
     ''' <summary>The text without line breaks, tabs and other control characters.</summary>

@@ -75,6 +75,13 @@ Public NotInheritable Class Utility
         Return value
     End Function
 
+    ''' <summary>The company the MGT-7 rows are deleted for.</summary>
+    Public Shared ReadOnly Property UserId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+
     Public Shared Function ReadUnicodeUTF8(ByVal value As Object) As String
         Return WebControlCS.UtilHelper.ReadUnicodeUTF8(value)
     End Function
@@ -116,6 +123,13 @@ Public NotInheritable Class GlobalVariables
     End Property
 
     Public Shared ReadOnly Property CompanyId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+
+    ''' <summary>The company the board-meeting records are kept for.</summary>
+    Public Shared ReadOnly Property G_ROC_ID As Integer
         Get
             Return CLSCompny.c_CompId
         End Get

@@ -31,16 +31,16 @@ Namespace WebControlCS
         End Function
 
         ''' <summary>The value, or the default when it is Nothing, DBNull or empty text.</summary>
-        Public Shared Function NullToValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+        Public Shared Function NullToValue(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             If IsNull(value) OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0) Then Return defaultValue
             Return value
         End Function
 
-        Public Shared Function NZ(ByVal value As Object, ByVal defaultValue As Object) As Object
+        Public Shared Function NZ(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             Return NullToValue(value, defaultValue)
         End Function
 
-        Public Shared Function CheckNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+        Public Shared Function CheckNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             Return NullToValue(value, defaultValue)
         End Function
 
@@ -49,7 +49,7 @@ Namespace WebControlCS
             Return value
         End Function
 
-        Public Shared Function GetStringValue(ByVal value As Object, ByVal defaultValue As String) As String
+        Public Shared Function GetStringValue(ByVal value As Object, Optional ByVal defaultValue As String = "") As String
             Return Convert.ToString(NullToValue(value, defaultValue))
         End Function
 
@@ -267,12 +267,12 @@ Namespace WebControlCS
 
         ''' <summary>Text with HTML tags removed and the common entities decoded.</summary>
         Public Shared Function StripHTML(ByVal value As Object) As String
-            Return Net.WebUtility.HtmlDecode(Regex.Replace(Safe(value), "<[^>]*>", ""))
+            Return System.Net.WebUtility.HtmlDecode(Regex.Replace(Safe(value), "<[^>]*>", ""))
         End Function
 
         ''' <summary>HTML entities in the text turned back into characters.</summary>
         Public Shared Function ChangeHTMlCode(ByVal value As Object) As String
-            Return Net.WebUtility.HtmlDecode(Safe(value))
+            Return System.Net.WebUtility.HtmlDecode(Safe(value))
         End Function
 
         Public Shared Function ToTitleCase(ByVal value As Object) As String

@@ -1,0 +1,403 @@
+' Members that the pieces of frm_GenerateXmlNew use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_GenerateXmlNew
+    Private Affixing_Company_Seal_Manually As Object
+    Private ApprovalStatus_In_Progress As Object
+    Private CbBcuOption As Object
+    Private Function CnvsinglecompTb(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private ConstDatasetTable As Object
+    Private ConstDatasetTable1 As Object
+    Private ConstFilterName As Object
+    Private ConstNullReplace As Object
+    Private ConstNullReplaceTag As Object
+    Private ConstQuoteOperator As Object
+    Private ConstTagCode As Object
+    Private ConstTagDescName As Object
+    Private ConstTagFYCode As Object
+    Private ConstTagName As Object
+    Private ConstTagSubType As Object
+    Private ConstTagType As Object
+    Private ConstnTablefinYear As Object
+    Private DIEU_KIEN_ID As Object
+    Private DIEU_KIEN_VT As Object
+    Private DataTypeBoolean As Object
+    Private DataTypeDatetime As Object
+    Private DataTypeMonetary As Object
+    Private DataTypeString As Object
+    Private FIELD_COMPANY_MST As Object
+    Private FIELD_COUNTRY As Object
+    Private FIELD_COUNTY As Object
+    Private FIELD_PROVINCES As Object
+    Private FIELD_PROVINCE_NAME As Object
+    Private FIELD_STREET As Object
+    Private FIELD_TAXCODE As Object
+    Private FILED_WEBSITE As Object
+    Private Sub FillAuditorDetails()
+    End Sub
+    Private Sub FillFinPeriodsPrev()
+    End Sub
+    Private Sub FillFormdetails()
+    End Sub
+    Private Sub FillFormdetailsPrev()
+    End Sub
+    Private Sub FillGridBoardrptPrev()
+    End Sub
+    Private Sub FillPrevFinPeriods()
+    End Sub
+    Friend NotInheritable Class FormObjects
+        Public Shared frmDirectorMas As Object
+        Public Shared frmMain As Object
+    End Class
+    Private Function FunctionShowdirect(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Sub GenerateXml()
+    End Sub
+    Friend NotInheritable Class GenerateXmlDa
+        Public Shared Function AddquoteIn(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private Function GetFormattedText(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function GetNumberText(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function IsNewSubsidiaryForm() As Object
+        Return Nothing
+    End Function
+    Private Sub LoadComboItem(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub LoadComboValue(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub LoadCombo_SecPan()
+    End Sub
+    Private Sub LoadNewData()
+    End Sub
+    Private Sub LoadSavedData()
+    End Sub
+    Friend NotInheritable Class M_SysEntity
+        Public Shared MsgBoxPromtMessage As Object
+    End Class
+    Private Manual_Sign As Object
+    Private Msg_save As Object
+    Private NAME_REP_OBJECTINFOR As Object
+    Private Net_Images_Filing_Electronically_using_digital_Signature_Certificate As Object
+    Private ObjGenInfldsignPrev As Object
+    Private Province As Object
+    Private Sub RefreshAuditorControls()
+    End Sub
+    Private Sub RefreshGeneralInfo()
+    End Sub
+    Private Function Remove3Half_Percent(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing, Optional ByVal p3 As Object = Nothing) As Object
+        Return Nothing
+    End Function
+    Friend NotInheritable Class ReportConstant
+        Public Shared AuditorsReportCorrectID As Object
+    End Class
+    Friend NotInheritable Class ResourceRKEA_AUD
+        Public Shared Common_labelAudittag0_Text As Object
+        Public Shared Common_labelHeading_Text As Object
+        Public Shared Common_labelState_Text As Object
+        Public Shared Common_labelAudittag0_Text0 As Object
+        Public Shared Common_LabelHead_Text As Object
+    End Class
+    Private Sub SaveGeneralInfoSection2()
+    End Sub
+    Private Sub SaveGeneralInfoSection3()
+    End Sub
+    Private Sub SaveGeneralInfoSection4()
+    End Sub
+    Private Sub SaveGeneralInfoSection5()
+    End Sub
+    Private Section379 As Object
+    Private Section380_14 As Object
+    Private Section380_9 As Object
+    Private Section380_OPTIONAL As Object
+    Private Section381_2 As Object
+    Private Section382 As Object
+    Private Section383 As Object
+    Friend NotInheritable Class Srch
+        Public Shared Cin As Object
+        Public Shared Function FinYearId(ParamArray args() As Object) As Object
+            Return Nothing
+        End Function
+    End Class
+    Private Sub UpdateGridviewCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object)
+    End Sub
+    Private VAL_CHECKED As Object
+    Private VAL_CHOICE_1 As Object
+    Private VAL_CHOICE_2 As Object
+    Private VAL_CHOICE_3 As Object
+    Private VAL_FIRST As Object
+    Private VAL_NONE As Object
+    Private VAL_OPT1 As Object
+    Private VAL_OPT2 As Object
+    Private VAL_OPT3 As Object
+    Private VAL_OPT_NONE As Object
+    Private VAL_SECOND As Object
+    Private VAL_SELECTED As Object
+    Private VAL_UNCHECKED As Object
+    Private Function ValidateTab1Controls() As Object
+        Return Nothing
+    End Function
+    Private XMLDataMas_Value As Object
+    Private XMLDataMas_Value_FieldId As Object
+    Private XMLDataMas_Value_FieldText As Object
+    Private XMLDataMas_Value_Value As Object
+    Private __n0dcf836e8c7001d0faf4a4b2 As Object
+    Private __n19d2caac5b173e21e7f0e6a7 As Object
+    Private __n216aad30ea7f64d1050f8268 As Object
+    Private __n2e02f7288d8ba05c1d03e7f5 As Object
+    Private __n320e5e302b7c4c1bca978524 As Object
+    Private __n332078622e9d44ebffd2e1df As Object
+    Private __n36a9e7f1c95b82ffb99743e0 As Object
+    Private __n39f285e3da4228a7b8b4a901 As Object
+    Private __n3e6b344042971bc7334681df As Object
+    Private __n3f9c86bb6741971b57d4c425 As Object
+    Private __n434437dd2e551013d4d24b6c As Object
+    Private __n48986d85f8c0a0601ef7c44a As Object
+    Private __n551f346da20d102527507e36 As Object
+    Private __n57a811f1ed181bb2fd2786c1 As Object
+    Private __n58f7b0780592032e4d8602a3 As Object
+    Private __n5ef358b2b0d9ec7733f53e68 As Object
+    Private __n65d0cdc55364cc2d9439ebcf As Object
+    Private __n6613e3aac3a10d58350a68e3 As Object
+    Private __n67586e98fad27da0b9968bc0 As Object
+    Private __n76041893ded822cad95e7825 As Object
+    Private __n7c2f2290b282a9630f38a244 As Object
+    Private __n7ca19a2994e0f667ba5e504e As Object
+    Private __n91f2c23bfd965fd6fbf8c7b3 As Object
+    Private __nae592fea7a46588094901044 As Object
+    Private __nb7586d310e5efb1b7d10a917 As Object
+    Private __nb80d00ff2021d295c1d7ac48 As Object
+    Private __nc8375c97ff4de7ffd388c9d4 As Object
+    Private __nca358758f6d27e6cf4527293 As Object
+    Private __nca48add3f02da5be26aadd79 As Object
+    Private __nddc33e37775dda87f02e504e As Object
+    Private __ne0c06eba2f471b2fd8b6b4c8 As Object
+    Private __ne77b9a9ae9e30b0dbdb6f510 As Object
+    Private __ne8546cc76760ca144478fd5a As Object
+    Private __nef6cbd2161eaea7943ce8693 As Object
+    Private __nf028317dba283095d41cf211 As Object
+    Private __nf898c58a70e17247525fa315 As Object
+    Private cmbApprovalStatus As Object
+    Private cmbFormStatus As Object
+    Private ctlCompany14 As Object
+    Private ctlCompany14b As Object
+    Private ctlCompany15 As Object
+    Private ctlInfo01 As Object
+    Private ctlInfo02 As Object
+    Private ctlInfo03 As Object
+    Private ctlInfo04 As Object
+    Private ctlInfo05 As Object
+    Private ctlInfo06 As Object
+    Private ctlInfo07 As Object
+    Private ctlInfo08 As Object
+    Private ctlInfo09 As Object
+    Private ctlInfo10 As Object
+    Private ctlInfo11 As Object
+    Private ctlInfo12 As Object
+    Private ctlInfo13 As Object
+    Private ctlInfo16 As Object
+    Private ctlInfo21 As Object
+    Private ctlInfo27 As Object
+    Private ctlInfo28 As Object
+    Private ctlInfo32 As Object
+    Private ctlInfo33 As Object
+    Private ctlInfo34 As Object
+    Private ctlInfo35 As Object
+    Private ctlInfo36 As Object
+    Private ctlInfo38 As Object
+    Private ctlInfo42 As Object
+    Private ctlInfo44 As Object
+    Private e_form_digital_signature_sign As Object
+    Private enumAmount1 As Object
+    Private enumDescription As Object
+    Private enumEmpty As Object
+    Private enumFalse As Object
+    Private enumJ As Object
+    Private enumNonNumeric As Object
+    Private enumTrue As Object
+    Private frmid As Object
+    Private gDbConnection As Object
+    Private Sub getauditordetails(ByVal p1 As Object)
+    End Sub
+    Friend WithEvents lblCompany01 As New Label
+    Friend WithEvents lblCompany02 As New Label
+    Friend WithEvents lblCompany03 As New Label
+    Friend WithEvents lblCompany04 As New Label
+    Friend WithEvents lblCompany05 As New Label
+    Friend WithEvents lblCompany06 As New Label
+    Friend WithEvents lblCompany09 As New Label
+    Friend WithEvents lblCompany10 As New Label
+    Friend WithEvents lblCompany11 As New Label
+    Friend WithEvents lblCompany12 As New Label
+    Friend WithEvents lblCompany13 As New Label
+    Friend WithEvents lblCompany14 As New Label
+    Friend WithEvents lblCompany15 As New Label
+    Friend WithEvents lblCountry As New Label
+    Friend WithEvents lblInfo01 As New Label
+    Friend WithEvents lblInfo02 As New Label
+    Friend WithEvents lblInfo03 As New Label
+    Friend WithEvents lblInfo04 As New Label
+    Friend WithEvents lblInfo05 As New Label
+    Friend WithEvents lblInfo06 As New Label
+    Friend WithEvents lblInfo07 As New Label
+    Friend WithEvents lblInfo08 As New Label
+    Friend WithEvents lblInfo09 As New Label
+    Friend WithEvents lblInfo10 As New Label
+    Friend WithEvents lblInfo11 As New Label
+    Friend WithEvents lblInfo12 As New Label
+    Friend WithEvents lblInfo13 As New Label
+    Friend WithEvents lblInfo14 As New Label
+    Friend WithEvents lblInfo15 As New Label
+    Friend WithEvents lblInfo16 As New Label
+    Friend WithEvents lblInfo17 As New Label
+    Friend WithEvents lblInfo18 As New Label
+    Friend WithEvents lblInfo19 As New Label
+    Friend WithEvents lblInfo20 As New Label
+    Friend WithEvents lblInfo21 As New Label
+    Friend WithEvents lblInfo22 As New Label
+    Friend WithEvents lblInfo23 As New Label
+    Friend WithEvents lblInfo24 As New Label
+    Friend WithEvents lblInfo25 As New Label
+    Friend WithEvents lblInfo26 As New Label
+    Friend WithEvents lblInfo27 As New Label
+    Friend WithEvents lblInfo28 As New Label
+    Friend WithEvents lblInfo29 As New Label
+    Friend WithEvents lblInfo30 As New Label
+    Friend WithEvents lblInfo31 As New Label
+    Friend WithEvents lblInfo32 As New Label
+    Friend WithEvents lblInfo33 As New Label
+    Friend WithEvents lblInfo34 As New Label
+    Friend WithEvents lblInfo35 As New Label
+    Friend WithEvents lblInfo36 As New Label
+    Friend WithEvents lblInfo37 As New Label
+    Friend WithEvents lblInfo38 As New Label
+    Friend WithEvents lblInfo40 As New Label
+    Friend WithEvents lblInfo41 As New Label
+    Friend WithEvents lblInfo42 As New Label
+    Friend WithEvents lblInfo43 As New Label
+    Friend WithEvents lblInfo44 As New Label
+    Friend WithEvents lblInfo45 As New Label
+    Friend WithEvents lblProvince As New Label
+    Private myGlobal As Object
+    Private Sub ngu(ByVal p1 As Object, ByVal p2 As Object, Optional ByVal p3 As Object = Nothing)
+    End Sub
+    Private Function ngv(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
+        Return Nothing
+    End Function
+    Private Sub ngw(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, Optional ByVal p4 As Object = Nothing)
+    End Sub
+    Private Sub ngx(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Private Sub ngy(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Private Sub ngz(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
+    End Sub
+    Private Sub nhb(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub nhc(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub nhd(ByVal p1 As Object, ByVal p2 As Object)
+    End Sub
+    Private Sub nhg()
+    End Sub
+    Private Sub nhk()
+    End Sub
+    ' The form's constants: obj.int holds the small numbers its names say; obj.str holds texts
+    ' (table, column and filter names) that the code keeps hidden: plain stand-ins, empty text,
+    ' except the number words, which are the numbers as text.
+    Friend NotInheritable Class obj
+        Friend NotInheritable Class int
+            Public Const ZERO As Integer = 0
+            Public Const ONE As Integer = 1
+            Public Const TWO As Integer = 2
+            Public Const THREE As Integer = 3
+            Public Const FOUR As Integer = 4
+            Public Const FIVE As Integer = 5
+            Public Const SIX As Integer = 6
+            Public Const SEVEN As Integer = 7
+            Public Const EIGHT As Integer = 8
+            Public Const TEN As Integer = 10
+            Public Const ELEVEN As Integer = 11
+        End Class
+        Friend NotInheritable Class str
+            Public Const DEFAULT_VALUE As String = ""
+            Public Const TABLECODE As String = ""
+            Public Const FIELD_DEDAULTVALUE As String = ""
+            Public Const SELECT_DATAROW_CRITERIA As String = ""
+            Public Const FIELD_FOR_CRITERIA As String = ""
+            Public Const DEFINITIONORDER_COL As String = ""
+            Public Const TABLEGENERAL As String = ""
+            Public Const NULL_VALUE As String = ""
+            Public Const DEFAULT_DATE_VALUE As String = ""
+            Public Const THREE As String = "3"
+            Public Const ONE As String = "1"
+            Public Const YEAR_COL As String = ""
+            Public Const MONTH_COL As String = ""
+            Public Const DATE_COL As String = ""
+            Public Const COLUMN_NUMBER_CRITERIA As String = ""
+            Public Const COLUMN_NUMBER As String = ""
+        End Class
+    End Class
+    Private objGenInfo As W23ACBLL.GeneralInfo_BLL
+    Private objXLsDesg As W23ACBLL.DesignationMaster
+    Private objXLsNewdtblst As Object
+    Private objXMLLsNewdt As Object
+    Private objXMLNew As W23ACBLL.XMLdata_BLL
+    Private parVal As Object
+    Private rdoInfo29a As Object
+    Private rdoInfo29b As Object
+    Private rdoInfo29c As Object
+    Private rdoInfo30a As Object
+    Private rdoInfo30b As Object
+    Private rdoInfo30c As Object
+    Private rdoInfo31a As Object
+    Private rdoInfo31b As Object
+    Private rdoInfo31c As Object
+    Private rdoInfo37a As Object
+    Private rdoInfo37b As Object
+    Private rdoInfo37c As Object
+    Private rdoInfo40a As Object
+    Private rdoInfo40b As Object
+    Private rdoInfo41a As Object
+    Private rdoInfo41b As Object
+    Private strFormtype As Object
+    Friend WithEvents tbpBasicData As New TabPage
+    Friend WithEvents tbpCompanyDetails As New TabPage
+    Friend WithEvents tbpOptions As New TabPage
+    Friend WithEvents tbpRequest As New TabPage
+    Friend WithEvents tbpSignatory As New TabPage
+    Friend WithEvents tbpStoringData As New TabPage
+    Friend WithEvents txtCompany05 As New TextBox
+    Friend WithEvents txtCompany06 As New TextBox
+    Friend WithEvents txtCompany10 As New TextBox
+    Friend WithEvents txtCompany11 As New TextBox
+    Friend WithEvents txtCompany12 As New TextBox
+    Friend WithEvents txtCompany13 As New TextBox
+    Friend WithEvents txtInfo14 As New TextBox
+    Friend WithEvents txtInfo15 As New TextBox
+    Friend WithEvents txtInfo17 As New TextBox
+    Friend WithEvents txtInfo18 As New TextBox
+    Friend WithEvents txtInfo19 As New TextBox
+    Friend WithEvents txtInfo20 As New TextBox
+    Friend WithEvents txtInfo22 As New TextBox
+    Friend WithEvents txtInfo23 As New TextBox
+    Friend WithEvents txtInfo24 As New TextBox
+    Friend WithEvents txtInfo25 As New TextBox
+    Friend WithEvents txtInfo26 As New TextBox
+End Class
+Partial Class frm_GenerateXmlNew
+    ' Company details load into the text boxes the way ShowDataText does.
+    Private Sub ApplyElement(ByVal lblElement As System.Windows.Forms.Label, ByVal txtValue As System.Windows.Forms.TextBox)
+        ShowDataText(lblElement, txtValue)
+    End Sub
+End Class
+Partial Class frm_GenerateXmlNew
+    Private Delegate Sub InvokeDelegate()
+End Class

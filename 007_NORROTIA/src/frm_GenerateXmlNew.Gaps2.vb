@@ -1,0 +1,6 @@
+' Members that the pieces of frm_GenerateXmlNew use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_GenerateXmlNew
+    Private Sub FillData()
+    End Sub
+End Class

@@ -1,0 +1,99 @@
+' Members that the pieces of frm_ShareAllotment use and no piece declares, written from their callers.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+Partial Class frm_ShareAllotment
+    Private Function AntiXss(ByVal p1 As Object, ByVal p2 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function AntiXssText(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private FLOAT_TYPE_0 As Object
+    Private Function GetMessageText(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private INT_TYPE_0 As Object
+    Private Sub LoadAllotment(ByVal p1 As Object)
+    End Sub
+    Private Const TAB_SHARE_BOARD_MEETING As Integer = 0
+    Private _ETRNoofShareOrigin_Id As Object
+    Private _IssShareFilter As Object
+    Private _TRDueAmountOrigin_Id As Object
+    Private _TRGrossAmountOrigin_Id As Object
+    Private _TRNoofShareOrigin_Id As Object
+    Private _TRPayableAmountOrigin_Id As Object
+    Private _TRtotalfeesOrigin_Id As Object
+    Private _TablenameIssShare As Object
+    Private _Tablenamebonus As Object
+    Private _b1TRNoofShareAfter_Id As Object
+    Private _b1TRNoofShareOrigincsafterBonus_Id As Object
+    Private _b2TRNoofShareAfter_Id As Object
+    Private _b2TRNoofShareOrigincsafterBonus_Id As Object
+    Private _b3TRNoofShareAfter_Id As Object
+    Private _b3TRNoofShareOrigincsafterBonus_Id As Object
+    Private _bETRNoofShareAfter_Id As Object
+    Private _bETRNoofShareOrigincsafterBonus_Id As Object
+    Private _bETRPayableamountOrigincsafterBonus_Id As Object
+    Private _bFilterAnd As Object
+    Private _bShareAppMasterId_Id As Object
+    Private _bTRNoofShareAfter_Id As Object
+    Private _bTRNoofShareOrigincsafterBonus_Id As Object
+    Private _bTRtotalfeesOrigincsafterBonus_Id As Object
+    Private _pointsign As Object
+    Private _scur As Object
+    Private Sub call_dtgrdCapitalDetails(ByVal p1 As Object)
+    End Sub
+    Private Sub call_dtgrdFounder(ByVal p1 As Object)
+    End Sub
+    Private Sub clear_dtgrdCapitalAllot()
+    End Sub
+    Private Sub clear_dtgrdCapitalDetails()
+    End Sub
+    Private g_sConnstring As Object
+    Private Function getApplicantName(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function getMeetingCompanyID(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function getMinSerialNo(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private Function getSharAllotPrice(ByVal p1 As Object) As Object
+        Return Nothing
+    End Function
+    Private modGeneral As Object
+    Private nColIndex_ShareAllotment_AmountPaid As Object
+    Private nColIndex_ShareAllotment_CapitalAllotment As Object
+    Private nColIndex_ShareAllotment_CapitalAllotmentPrice As Object
+    Private nColIndex_ShareAllotment_Date As Object
+    Private nColIndex_ShareAllotment_PaidType As Object
+    Private nColIndex_ShareAllotment_PartnerName As Object
+    Private nColIndex_ShareAllotment_ShareIncDecID As Object
+    Private nColIndex_ShareAllotment_ShareIncDecSerial As Object
+    Private nColIndex_ShareAllotment_ShareTotal As Object
+    Private nColIndex_ShareIncDecDetail_AmountPresentLeft As Object
+    Private nColIndex_ShareIncDecDetail_AmountPresentSum As Object
+    Private nColIndex_ShareIncDecDetail_AmountUnresentLeft As Object
+    Private nColIndex_ShareIncDecDetail_AmountUnresentSum As Object
+    Private nColIndex_ShareIncDecDetail_Date As Object
+    Private nColIndex_ShareIncDecDetail_EditID As Object
+    Private nColIndex_ShareIncDecDetail_IncDec As Object
+    Private nColIndex_ShareIncDecDetail_Misc As Object
+    Private nColIndex_ShareIncDecDetail_OriAmount As Object
+    Private nColIndex_ShareIncDecDetail_OriAmountPresent As Object
+    Private nColIndex_ShareIncDecDetail_OriAmountUnresent As Object
+    Private nColIndex_ShareIncDecDetail_OriPrice As Object
+    Private nColIndex_ShareIncDecDetail_OriUnit As Object
+    Private nColIndex_ShareIncDecDetail_Price As Object
+    Private nColIndex_ShareIncDecDetail_SerialNo As Object
+    Private nColIndex_ShareIncDecDetail_ShareIssuedOnPaid As Object
+    Private nDtgrdCapitalAllotmentHeight As Object
+    Private nDtgrdCapitalDetailHeight As Object
+    Private nDtgrdCapitalDetailVeryLowHeight As Object
+    Private nDtgrdWasa2mnHeight As Object
+    Private nDtgrdWasa2mnVeryLowHeight As Object
+    Private nPnlFounderHeight As Object
+    Private nPnlFounderVeryLowHeight As Object
+    Private Sub qjr(ByVal p1 As Object)
+    End Sub
+End Class
