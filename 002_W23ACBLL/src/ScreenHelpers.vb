@@ -138,3 +138,22 @@ Partial Public Class DirectorMaster
         Public Shared ReadOnly tdl As String = ""
     End Class
 End Class
+
+Partial Public Class XMLdata_BLL
+    ''' <summary>The company's details, as GetData gives them.</summary>
+    Public Function getvalue(ByVal Compid As Integer) As DataSet
+        Return GetData(Compid)
+    End Function
+
+    ''' <summary>
+    ''' The XBRL master data of a value type or of a form's map code. No table of the databases
+    ''' holds it, so the DataSet comes back empty and the callers find no rows.
+    ''' </summary>
+    Public Function GetXMLdata(ByVal valueType As Object) As DataSet
+        Return New DataSet
+    End Function
+
+    Public Function GetMasterXbrlForGivenForm(ByVal mapCode As Object) As DataSet
+        Return New DataSet
+    End Function
+End Class

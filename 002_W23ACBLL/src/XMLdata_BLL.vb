@@ -8,7 +8,7 @@ Imports W23ACDALC
 ''' ShowMessageError with a code and falls out with the empty DataSet created at the top. No
 ''' state is kept between calls except _ms.
 ''' </summary>
-Public Class XMLdata_BLL
+Partial Public Class XMLdata_BLL
     Inherits bll_UtilFunction
 
     ''' <summary>

@@ -20,6 +20,12 @@ Public Class FormMGT7
     Public Property Fyear() As Int64 = 0
     Public Property DataInput() As String = ""
     Public Property TagId() As String = ""
+    ''' <summary>The XBRL tag of the row, the same as TagId.</summary>
+    Public ReadOnly Property XBRLTagId() As String
+        Get
+            Return TagId
+        End Get
+    End Property
     ''' <summary>
     ''' IsDeleted is stored as a column at position 4, while DeleteRow below is only reported
     ''' through IsDeleteRow and is not written as a column.

@@ -16,8 +16,5 @@ Partial Class frm_ExcelOptions
     Friend Function Get_Sheet_Name(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend NotInheritable Class XCelApp
-        Public Shared xlsApp As Object
-        Public Shared xlsApp_Before As Object
-    End Class
+    Friend XCelApp As Object
 End Class

@@ -1,7 +1,9 @@
 ' Members that the pieces of AddAuditorsDetails use and no piece declares, written from their callers.
 Partial Class AddAuditorsDetails
-    Friend Function NullSafeString(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function NullSafeString(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend NotInheritable Class vsk
         Public Shared Function AudDetailsList(ParamArray args() As Object) As Object

@@ -198,7 +198,7 @@ Partial Public Class ClsImportXMLFormAoc4
                 ' _LocalTmpCompId.
                 bll.Insert(Me._LocalTmpCompId, Me.exp)
                 Me.bllAOC4 = Nothing
-                getSRN()
+                getSRN("")
 
                 ' For each child that has a capacity element, auditor rows whose AuditorName
                 ' equals that text are looked up. AddAudSRN runs once per child after the inner

@@ -17,9 +17,12 @@ Partial Class ClsImportXMLFormAoc4
     Friend Function aazb(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Public Function castDecimalIcewil(ByVal value As Object) As Decimal
-        If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CDec(Val(CStr(value).Replace(",", "")))
+    ' The tag text as a number when it is one, else the text itself (callers also compare it with YES/NO).
+    Public Function castDecimalIcewil(ByVal value As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0D
+        Dim text As String = CStr(value).Trim
+        If IsNumeric(text) Then Return CDec(text)
+        Return text
     End Function
     Friend Function CharKlart(ByVal value As Object, Optional ByVal format As Object = Nothing) As Object
         ' One argument: the value as trimmed text. With "YYYY": the year of a date, or of a text

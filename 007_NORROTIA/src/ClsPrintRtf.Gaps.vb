@@ -20,8 +20,8 @@ Partial Class ClsPrintRtf
         Public Shared Function CopyRtf(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Shared Function Wgetcell(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function Wgetcell(ParamArray args() As Object) As ArrayList
+            Return New ArrayList
         End Function
         Public Shared Function Wmid(ParamArray args() As Object) As String
             Return ""

@@ -21,8 +21,8 @@ Partial Class ClsprintKmp
         Public Shared Function CopyTree(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Shared Function GetTagItems(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function GetTagItems(ParamArray args() As Object) As ArrayList
+            Return New ArrayList
         End Function
         Public Shared Function ReplaceCountTag(ParamArray args() As Object) As String
             Return ""

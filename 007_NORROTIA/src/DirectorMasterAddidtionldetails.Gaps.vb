@@ -21,8 +21,10 @@ Partial Class DirectorMasterAddidtionldetails
             Return If(args.Length > 0, args(0), Nothing)
         End Function
     End Class
-    Friend Function CStrN(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function CStrN(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend NotInheritable Class dobj
         Public Shared Function getcountrycode(ParamArray args() As Object) As Object

@@ -134,7 +134,7 @@ Partial Public Class FORMDPT_3
     Private Sub SimpanData()
         Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
         Dim ListValue As ArrayList
-        Dim msgerr As String
+        Dim msgerr As BrasatiaException.BrasatiaException
         FThread = New frm_wait
         FThread.Show()
         Me.Refresh()

@@ -387,9 +387,9 @@ Partial Public Class FORMDPT_3
 
         ' Val reads only the leading number and treats empty or non-numeric text as 0, so partly
         ' typed entries never raise errors.
-        Dim total_IB As Double = Val(tbl_01_28_1_1_1a.Text) + Val(tbl_01_29_1_1_1b.Text)
+        Dim total_IB As Double = Conversion.Val(tbl_01_28_1_1_1a.Text) + Conversion.Val(tbl_01_29_1_1_1b.Text)
 
-        Dim total_IIA As Double = Val(tbl_01_31h_1_2_3.Text) + Val(tbl_01_31i_1_2_3.Text) + Val(tbl_01_31j_1_2_3.Text) + Val(tbl_01_31k_1_2_3.Text) + Val(tbl_01_31l_1_2_3.Text)
+        Dim total_IIA As Double = Conversion.Val(tbl_01_31h_1_2_3.Text) + Conversion.Val(tbl_01_31i_1_2_3.Text) + Conversion.Val(tbl_01_31j_1_2_3.Text) + Conversion.Val(tbl_01_31k_1_2_3.Text) + Conversion.Val(tbl_01_31l_1_2_3.Text)
         ' Example: 1a = 1000 and 1b = 500 give 1500. With h = 100, i = 200 and j, k, l empty, the
         ' deductions are 300, so "1200" is written to tbl_01_31m_1_2_3.
         tbl_01_31m_1_2_3.Text = CStr(total_IB - total_IIA)
@@ -402,9 +402,9 @@ Partial Public Class FORMDPT_3
     ''' </summary>
     Private Sub Add_Total_I()
 
-        Dim total_IB As Double = Val(tbl_01_26_1_1.Text)
-        Dim total_IA As Double = Val(tbl_01_27_1_1a.Text) + Val(tbl_01_27a_1_1b.Text)
-        Dim total_IIB As Double = Val(tbl_01_32_1_2.Text)
+        Dim total_IB As Double = Conversion.Val(tbl_01_26_1_1.Text)
+        Dim total_IA As Double = Conversion.Val(tbl_01_27_1_1a.Text) + Conversion.Val(tbl_01_27a_1_1b.Text)
+        Dim total_IIB As Double = Conversion.Val(tbl_01_32_1_2.Text)
         tbl_01_33_1_2.Text = CStr(total_IB + total_IA + total_IIB)
 
     End Sub

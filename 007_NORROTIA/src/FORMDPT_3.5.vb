@@ -136,13 +136,13 @@ Partial Public Class FORMDPT_3
                 ' Upper bound: nf25a3ecbac0116fdbb747757 + n2d8a2f07b3508ed650e91220 +
                 ' n332078622e9d44ebffd2e1df - nf5ced90fd1be73a76a863237, each read with Val.
                 ' Example: 100 + 20 + 10 - 5 gives rismin = 125.
-                rismin = Val(nf25a3ecbac0116fdbb747757.Text) + Val(n2d8a2f07b3508ed650e91220.Text) + Val(n332078622e9d44ebffd2e1df.Text) - Val(nf5ced90fd1be73a76a863237.Text)
+                rismin = Conversion.Val(nf25a3ecbac0116fdbb747757.Text) + Conversion.Val(n2d8a2f07b3508ed650e91220.Text) + Conversion.Val(n332078622e9d44ebffd2e1df.Text) - Conversion.Val(nf5ced90fd1be73a76a863237.Text)
                 ' Lower bound: the same sum, except the first term is n690ba5b8a42559f61d848e99.
                 ' With that field at 60 and the other numbers as above, scamin = 60 + 20 + 10 - 5
                 ' = 85. So an entry of 85 to 125 passes the next test. If the first term here is
                 ' larger than in rismin, the lower bound is above the upper one and no value can
                 ' pass.
-                scamin = Val(n690ba5b8a42559f61d848e99.Text) + Val(n2d8a2f07b3508ed650e91220.Text) + Val(n332078622e9d44ebffd2e1df.Text) - Val(nf5ced90fd1be73a76a863237.Text)
+                scamin = Conversion.Val(n690ba5b8a42559f61d848e99.Text) + Conversion.Val(n2d8a2f07b3508ed650e91220.Text) + Conversion.Val(n332078622e9d44ebffd2e1df.Text) - Conversion.Val(nf5ced90fd1be73a76a863237.Text)
                 ' The Text is compared directly with a Double, which compiles only with Option
                 ' Strict Off. Visual Basic then converts the string to Double, and text that is
                 ' not a number raises InvalidCastException here, whereas Val would give 0. With
@@ -156,7 +156,7 @@ Partial Public Class FORMDPT_3
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     MessageBox.Show("Ditare, completati campul total fond !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     nab897fbdedfa502b2d839b6a.Focus()
-                ElseIf Val(nee3747da99ef96634d147b4b.Text) < Val(nab897fbdedfa502b2d839b6a.Text) Then
+                ElseIf Conversion.Val(nee3747da99ef96634d147b4b.Text) < Conversion.Val(nab897fbdedfa502b2d839b6a.Text) Then
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     Dim sm1 As DialogResult
                     sm1 = MessageBox.Show("Ditare, totalul încasãrilor comisioane etc. nu poate fi mai mare decît suma fond !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -166,7 +166,7 @@ Partial Public Class FORMDPT_3
                     Dim sm1 As DialogResult
                     sm1 = MessageBox.Show("Ditare, completati campul numarul imprumuturi noi in perioada specificata !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n4a64a107f0cb32536e5bce6c.Focus()
-                ElseIf Val(nee3747da99ef96634d147b4b.Text) < Val(n4a64a107f0cb32536e5bce6c.Text) Then
+                ElseIf Conversion.Val(nee3747da99ef96634d147b4b.Text) < Conversion.Val(n4a64a107f0cb32536e5bce6c.Text) Then
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     Dim sm1 As DialogResult
                     sm1 = MessageBox.Show("Ditare, nu se poate introduce numarul de imprumuturi noi, solicitate in perioada specificata, este mai mare decît suma fond !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -176,7 +176,7 @@ Partial Public Class FORMDPT_3
                     Dim sm1 As DialogResult
                     sm1 = MessageBox.Show("Ditare, completati campul numar imprumuturi aprobate in perioada specificata din cadrul celor solicitate !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n2f0fd1e89b8de1d57292742e.Focus()
-                ElseIf Val(nee3747da99ef96634d147b4b.Text) < Val(n2f0fd1e89b8de1d57292742e.Text) Then
+                ElseIf Conversion.Val(nee3747da99ef96634d147b4b.Text) < Conversion.Val(n2f0fd1e89b8de1d57292742e.Text) Then
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     MessageBox.Show("Ditare, nu se poate introduce numarul de imprumuturi aprobate , este mai mare decît suma fond !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n2f0fd1e89b8de1d57292742e.Focus()
@@ -185,7 +185,7 @@ Partial Public Class FORMDPT_3
                     Dim sm1 As DialogResult
                     sm1 = MessageBox.Show("Ditare, completati campul numar imprumuturi acordate cumulativ in perioada specificata din cadrul celor aprobate !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n9c85ae29c8bdc4831e0bebe9.Focus()
-                ElseIf Val(nee3747da99ef96634d147b4b.Text) < Val(n9c85ae29c8bdc4831e0bebe9.Text) Then
+                ElseIf Conversion.Val(nee3747da99ef96634d147b4b.Text) < Conversion.Val(n9c85ae29c8bdc4831e0bebe9.Text) Then
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     MessageBox.Show("Ditare, nu se poate introduce numarul de imprumuturi acordate cumulativ , este mai mare decît suma fond !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n9c85ae29c8bdc4831e0bebe9.Focus()
@@ -193,7 +193,7 @@ Partial Public Class FORMDPT_3
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     MessageBox.Show("Ditare, completati campul numar de persoane care au primit imprumut in perioada specificata !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n7cb7c4547cf2653590d7a9ac.Focus()
-                ElseIf n7cb7c4547cf2653590d7a9ac.Text < ((Val(n2f0fd1e89b8de1d57292742e.Text) + Val(n9c85ae29c8bdc4831e0bebe9.Text)) * 12) Then
+                ElseIf n7cb7c4547cf2653590d7a9ac.Text < ((Conversion.Val(n2f0fd1e89b8de1d57292742e.Text) + Conversion.Val(n9c85ae29c8bdc4831e0bebe9.Text)) * 12) Then
                     ne52d9c508c502347344d8c07.SelectedTab = n67586e98fad27da0b9968bc0
                     MessageBox.Show("Ditare, numarul de persoane care au primit imprumut in perioada specificata, trebuie sa fie minim 12 ori sumele aprobate si acordate !", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     n7cb7c4547cf2653590d7a9ac.Focus()

@@ -19,11 +19,11 @@ Partial Public Class FORMDPT_3
                     If A.ea.vxv(dpu.Tables(A.k.sj(243970)).Rows(A.j.re(131332))(A.k.sj(244705)), A.k.sj(244065)) = A.k.sj(244518) Then
                         ' The entered text is converted with CDbl, so non-numeric text raises an
                         ' exception here, before Max is set.
-                        __n2d37035d29adb13da1bc43a5.Max = Val(CDbl(CType(__nb0dc5c381a7c21a3fa9fdc2b, System.Windows.Forms.TextBox).Text) * A.j.aaos(131340))
+                        __n2d37035d29adb13da1bc43a5.Max = Conversion.Val(CDbl(CType(__nb0dc5c381a7c21a3fa9fdc2b, System.Windows.Forms.TextBox).Text) * A.j.aaos(131340))
                     ElseIf A.ea.vxv(dpu.Tables(A.k.sj(243970)).Rows(A.j.re(131348))(A.k.sj(244705)), A.k.sj(244065)) = A.k.sj(389292) Then
                         ' Same formula as the first branch, but with a different multiplier for
                         ' the second setting value.
-                        __n2d37035d29adb13da1bc43a5.Max = Val(CDbl(CType(__nb0dc5c381a7c21a3fa9fdc2b, System.Windows.Forms.TextBox).Text) * A.j.aaos(131356))
+                        __n2d37035d29adb13da1bc43a5.Max = Conversion.Val(CDbl(CType(__nb0dc5c381a7c21a3fa9fdc2b, System.Windows.Forms.TextBox).Text) * A.j.aaos(131356))
                     End If
 
                 End If

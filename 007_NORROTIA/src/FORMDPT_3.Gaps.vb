@@ -15,15 +15,15 @@ Partial Class FORMDPT_3
     End Class
     Friend Function CTrimDecimal(ByVal value As Object) As Decimal
         If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CDec(Val(CStr(value).Replace(",", "")))
+        Return CDec(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend Function CTrimInt(ByVal value As Object) As Integer
         If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CInt(Val(CStr(value).Replace(",", "")))
+        Return CInt(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend Function CTrimLong(ByVal value As Object) As Long
         If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CLng(Val(CStr(value).Replace(",", "")))
+        Return CLng(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend WithEvents dtpDPT_02 As New DateTimePicker
     Friend WithEvents dtpDPT_03 As New DateTimePicker

@@ -36,43 +36,43 @@ Partial Class FormADT_1
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend msg_heading As Object
-    Friend lbl24 As Object
-    Friend rdobx23ba As Object
-    Friend lbl26 As Object
-    Friend rdobx25ba As Object
-    Friend lbl28 As Object
-    Friend txtbox27b As Object
-    Friend lbl30 As Object
-    Friend rdobx29ba As Object
-    Friend lbl32 As Object
-    Friend dtp31 As Object
-    Friend lbl34 As Object
-    Friend txtbox33 As Object
-    Friend lbl36 As Object
-    Friend rdobx35ba As Object
-    Friend lbl38 As Object
-    Friend txtbox37b As Object
-    Friend lbl40 As Object
-    Friend rdobx39ba As Object
-    Friend lbl42 As Object
-    Friend txtbox41b As Object
-    Friend lbl44 As Object
-    Friend txtbox43b As Object
-    Friend lbl46 As Object
-    Friend txtbox45b As Object
-    Friend lbl48 As Object
-    Friend txtbox47 As Object
-    Friend lbl50 As Object
-    Friend txtbox49b As Object
-    Friend lbl52 As Object
+    Friend lbl24 As New Label
+    Friend rdobx23ba As New RadioButton
+    Friend lbl26 As New Label
+    Friend rdobx25ba As New RadioButton
+    Friend lbl28 As New Label
+    Friend txtbox27b As New TextBox
+    Friend lbl30 As New Label
+    Friend rdobx29ba As New RadioButton
+    Friend lbl32 As New Label
+    Friend dtp31 As New DateTimePicker
+    Friend lbl34 As New Label
+    Friend txtbox33 As New TextBox
+    Friend lbl36 As New Label
+    Friend rdobx35ba As New RadioButton
+    Friend lbl38 As New Label
+    Friend txtbox37b As New TextBox
+    Friend lbl40 As New Label
+    Friend rdobx39ba As New RadioButton
+    Friend lbl42 As New Label
+    Friend txtbox41b As New TextBox
+    Friend lbl44 As New Label
+    Friend txtbox43b As New TextBox
+    Friend lbl46 As New Label
+    Friend txtbox45b As New TextBox
+    Friend lbl48 As New Label
+    Friend txtbox47 As New TextBox
+    Friend lbl50 As New Label
+    Friend txtbox49b As New TextBox
+    Friend lbl52 As New Label
     Friend sys_GetLongYear As Object
     Friend Function GetDecodeValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend rdobx23bb As Object
-    Friend rdobx25bb As Object
-    Friend rdobx29bb As Object
-    Friend rdobx35bb As Object
+    Friend rdobx23bb As New RadioButton
+    Friend rdobx25bb As New RadioButton
+    Friend rdobx29bb As New RadioButton
+    Friend rdobx35bb As New RadioButton
     Friend Sub GetFormADT_1Amt(ParamArray args() As Object)
     End Sub
     Friend Sub adt1_ClControls(ParamArray args() As Object)
@@ -103,4 +103,14 @@ Partial Class FormADT_1
     Friend NotInheritable Class Stored_Procedures
         Public Shared Usp_auditor_letterver As Object
     End Class
+End Class
+
+Partial Class FormADT_1
+    Private Delegate Sub adtDelegate()
+
+    ' Run on the UI thread by the load worker (IncarcareDate): fills the grid and the saved answers.
+    Private Sub adt1_IncLoaderData()
+        adt1_IncLoaderGrid()
+        LoadFormADT_1Data()
+    End Sub
 End Class

@@ -7,8 +7,10 @@ Partial Class FormINC29Capitalstruct
         Public Shared Function GetString(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+        ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function IfNull(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            Return args(0)
         End Function
     End Class
     Private DEFAULT_ID As Object
@@ -75,5 +77,44 @@ Partial Class FormINC29Capitalstruct
     End Sub
     Private Sub rnn(ByVal mlabel As Label, ByVal mlabel1 As Label, ByVal mtext As TextBox)
         BindData(mlabel, mlabel1, mtext)
+    End Sub
+End Class
+Partial Class FormINC29Capitalstruct
+    ' The save is also run directly, not only as the worker's DoWork.
+    Private Sub SaveForm_INC()
+        SaveForm_INC(Nothing, Nothing)
+    End Sub
+End Class
+Partial Class FormINC29Capitalstruct
+    ' The designer procedure of this form is rnm.
+    Private Sub InitializeComponent()
+        rnm()
+    End Sub
+    ''' <summary>
+    ''' The worker's save step: every box that BindData fills is sent back through UpdateData,
+    ''' in the same order.
+    ''' </summary>
+    Private Sub SaveData()
+        UpdateData(LabelTotalModal, TextCapitalSdm)
+        UpdateData(LabelBanyaknyaSaham, LabelModalDasar, txtBanyaknyaSahamBermodal)
+        UpdateData(LabelBanyaknyaSaham, LabelModalDitempatkan, TextModalDisetorBanyaknyaSahamBermodal)
+        UpdateData(LabelBanyaknyaSaham, LabelModalDisetor, TextBanyaknyaSahamDisetor)
+        UpdateData(LabelNominalPerLembarSaham, LabelModalDasar, TextJumlahNominalPerLembarSaham)
+        UpdateData(LabelNominalPerLembarSaham, LabelModalDitempatkan, TextModalDisetorJumlahNominalLembarSaham)
+        UpdateData(LabelNominalPerLembarSaham, LabelModalDisetor, TextNominalSahamDisetor)
+        UpdateData(LabelJumlahModal, LabelModalDasar, TextModalditempatkulturKola)
+        UpdateData(LabelJumlahModal, LabelModalDitempatkan, TextModalDisetorModaldiluarSahamModal)
+        UpdateData(LabelJumlahModal, LabelModalDisetor, TextModalDisetorModalDitempatkanSahamBermodal)
+        UpdateData(LabelTotalPenyertaan, TextTotalPenyertaan)
+        UpdateData(LabelSahamPenyertaan, LabelPenyertaanDasar, Textpenuhi)
+        UpdateData(LabelSahamPenyertaan, LabelPenyertaanDitempatkan, TextModalDisetorpenuhi)
+        UpdateData(LabelNominalPenyertaan, LabelPenyertaanDasar, TextModalDisetordaritabungan)
+        UpdateData(LabelNominalPenyertaan, LabelPenyertaanDitempatkan, TextModalDisetordarideposito)
+        UpdateData(LabelJumlahPenyertaan, LabelPenyertaanDasar, Textpenyertaanlainnya)
+        UpdateData(LabelJumlahPenyertaan, LabelPenyertaanDitempatkan, TextModalDisetordaridepositototal)
+        UpdateData(LabelSahamyangdiperdagangkandipasar, TextShahamdiperdagangkan)
+        UpdateData(LabelvolumeSahamtidakditerbitkan, TextSahamtidakditerbitkan)
+        UpdateData(LabelModalyangDisetorOlehPemilikpenuhi, TextModaldisetorpenuhiBentukaset)
+        UpdateData(LabelBentukAset, TextBentukAsetnya)
     End Sub
 End Class

@@ -69,7 +69,8 @@ Partial Class FormINC29Nomnation
     Private Label42 As Object
     Private Label43 As Object
     Private Label44 As Object
-    Private MyDataBinding As Object
+    Private Sub MyDataBinding()
+    End Sub
     Private NamaProyek As Object
     Private Function RecFlag() As Object
         Return Nothing
@@ -198,4 +199,29 @@ Partial Class FormINC29Nomnation
 End Class
 Partial Class FormINC29Nomnation
     Private Delegate Sub dlgMyDataBinding()
+End Class
+Partial Class FormINC29Nomnation
+    Friend WithEvents RadioButton1 As New RadioButton
+    Friend WithEvents RadioButton2 As New RadioButton
+    Friend WithEvents RadioButton3 As New RadioButton
+    Friend WithEvents TextBox1 As New TextBox
+    Friend WithEvents TextBox11 As New TextBox
+    Friend WithEvents TextBox13 As New TextBox
+    Friend WithEvents TextBox14 As New TextBox
+    Friend WithEvents TextBox18 As New TextBox
+    Friend WithEvents TextBox19 As New TextBox
+    Friend WithEvents TextBox2 As New TextBox
+    Friend WithEvents TextBox21 As New TextBox
+    Friend WithEvents TextBox23 As New TextBox
+    Friend WithEvents TextBox27 As New TextBox
+    Friend WithEvents TextBox28 As New TextBox
+    Friend WithEvents TextBox29 As New TextBox
+    Friend WithEvents TextBox3 As New TextBox
+    Friend WithEvents TextBox30 As New TextBox
+    Friend WithEvents TextBox4 As New TextBox
+    Friend WithEvents TextBox5 As New TextBox
+    Friend WithEvents TextBox6 As New TextBox
+    Friend WithEvents TextBox7 As New TextBox
+    Friend WithEvents TextBox8 As New TextBox
+    Friend WithEvents TextBox9 As New TextBox
 End Class

@@ -16,8 +16,10 @@ Partial Class FormMGT_15vb
     Private MitemIds As Object
     Private NamePDFMGT15 As Object
     Private OptiontitlMGT15 As Object
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function RegNull(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
     Private knCoId As Object
     Private knTemp As Object

@@ -45,6 +45,7 @@ Partial Public Class FormNoINC
     ''' also stamps mPreviousInc with the server date held in mData.
     ''' </summary>
     Public Sub SendOption(ByVal FrmType As String, ByVal MasterRecordId As Integer) ' for PreviousInc
+        Dim mPreviousInc As Object
         CreateForm(Me)
         mPreviousInc = mData.Server_Date
         mVasRecordID = MasterRecordId
@@ -112,6 +113,7 @@ Partial Public Class FormNoINC
     ''' to mData.Comp_Code.
     ''' </summary>
     Private Sub LoadMasterData() Handles btnRefresh.Click
+        Dim mFormBLL As W23ACBLL.FormNoINC_BLL, dsMaster As DataSet
         mFormBLL = New W23ACBLL.FormNoINC_BLL
         dsMaster = mFormBLL.GetMasterdata(mData.Comp_Code)
         mFormBLL = Nothing
@@ -122,6 +124,7 @@ Partial Public Class FormNoINC
     ''' mVasRecordID was never set, it is passed at its default value.
     ''' </summary>
     Private Sub LoadFromINC()
+        Dim mFormBLL As W23ACBLL.FormNoINC_BLL, dsFromINC As DataSet
         mFormBLL = New W23ACBLL.FormNoINC_BLL
         dsFromINC = mFormBLL.GetFrom_INC(mData.Comp_Code, mVasRecordID)
         mFormBLL = Nothing
@@ -132,6 +135,7 @@ Partial Public Class FormNoINC
     ''' so the list depends on the server's date rather than the local clock.
     ''' </summary>
     Private Sub LoadRoc() Handles btnclear.Click
+        Dim mXmlBLL As W23ACBLL.XmlStructureMas_BLL, dsRoc As DataSet
         mXmlBLL = New W23ACBLL.XmlStructureMas_BLL
         dsRoc = mXmlBLL.GetData_Form18_Roc(mData.Server_Date)
         mXmlBLL = Nothing
@@ -142,6 +146,7 @@ Partial Public Class FormNoINC
     ''' leaves its list empty.
     ''' </summary>
     Private Sub LoadSubwork()
+        Dim mXmlBLL As W23ACBLL.XmlStructureMas_BLL
         mXmlBLL = New W23ACBLL.XmlStructureMas_BLL
         dsSubwork = mXmlBLL.GetSubwork()
         mXmlBLL = Nothing
@@ -152,6 +157,7 @@ Partial Public Class FormNoINC
     ''' mDistrictBLL.
     ''' </summary>
     Private Sub LoadDistrict()
+        Dim mDistrictBLL As W23ACBLL.XmlStructureMas_BLL, dsDistrict As DataSet
         mDistrictBLL = New W23ACBLL.XmlStructureMas_BLL
         dsDistrict = mDistrictBLL.GetData_Form18_District()
         mDistrictBLL = Nothing

@@ -10,7 +10,9 @@ Partial Class FormSH_6_Excel
     Private FormPrincipal As Object
     Private TabPage As System.Windows.Forms.TabPage
     Private cResource As Object
-    Private Function catc_excel_rowEx(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A sheet cell as text for the named field; an empty cell gives "".</summary>
+    Private Function catc_excel_rowEx(ByVal value As Object, ByVal fieldName As String) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value).Trim
     End Function
 End Class

@@ -4,7 +4,9 @@ Partial Class Form_MBP
     Private ConnectionString As Object
     Private Sub InitOnceWithEventHandlers(ByVal p1 As Object)
     End Sub
-    Private Function getValue_checkNULL(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A stored value; Nothing or DBNull gives 0 for "Integer" and "" for other kinds.</summary>
+    Private Function getValue_checkNULL(ByVal value As Object, ByVal kind As String) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(kind = "Integer", CObj(0), CObj(""))
+        Return value
     End Function
 End Class

@@ -1,7 +1,9 @@
 ' Members that the pieces of FrmCHGExcel use and no piece declares, written from their callers.
 Partial Class FrmCHGExcel
-    Friend Function What_cell(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function What_cell(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend COLUMN_FECHA_FACTICO As Object
     Friend CHG7_FECHA_REGISTRO_CREACION As Object

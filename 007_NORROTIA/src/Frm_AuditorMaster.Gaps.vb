@@ -52,11 +52,15 @@ Partial Class Frm_AuditorMaster
     End Sub
     Private Sub Panel_Load_DataBinding_DDL_LL()
     End Sub
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function ReturnString(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
+    ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
     Private Function ReturnValue(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return p2
+        Return p1
     End Function
     Private Sub SETAlternateRowColor(ByVal p1 As Object)
     End Sub

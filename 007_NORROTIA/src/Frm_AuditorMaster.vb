@@ -115,7 +115,7 @@ Partial Class Frm_AuditorMaster
     ''' </summary>
     Private Sub Replace_Function()
         xmlStructureBll = New W23ACBLL.XmlStructureMas_BLL
-        districtTable = xmlStructureBll.GetData_Form18_District
+        districtTable = xmlStructureBll.GetData_Form18_District.Tables(0)
         ' Only the business object is released here; the DataTable it returned stays referenced by
         ' districtTable.
         xmlStructureBll = Nothing

@@ -43,6 +43,7 @@ Partial Public Class Frm_CompanyMas
         _SelfPartner = False
     End Sub
     Private Sub LoadDistrict() Handles btnRefresh.Click, txtCinPartner.KeyDown
+        Dim _XmlStructureBll As W23ACBLL.XmlStructureMas_BLL
         Dim _Districtdt As Object
         ' A new BLL object is created for each call and dropped right after, so only the returned
         ' district data survives, in _Districtdt.
@@ -51,6 +52,7 @@ Partial Public Class Frm_CompanyMas
         _XmlStructureBll = Nothing
     End Sub
     Private Sub FillROC() Handles optROC.CheckedChanged
+        Dim _XmlStructureBll As W23ACBLL.XmlStructureMas_BLL
         Dim _ROCAddress As Object
         _XmlStructureBll = New XmlStructureMas_BLL
         ' ROC data is fetched for the current _CoCode, so that field must already hold the

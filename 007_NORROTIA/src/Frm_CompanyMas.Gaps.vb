@@ -5,12 +5,16 @@ Partial Class Frm_CompanyMas
         Public Const Checked As Boolean = True
         Public Const Unchecked As Boolean = False
     End Class
-    Private Function CDA(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A stored value, or the given default when it is Nothing or DBNull.</summary>
+    Private Function CDA(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Friend NotInheritable Class ClsScreenfieldmaster
+        ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function NzValue(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            Return args(0)
         End Function
         Public Shared Function ToText(ParamArray args() As Object) As Object
             Return Nothing
@@ -44,14 +48,17 @@ Partial Class Frm_CompanyMas
         Public Shared Function getMsg(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+        ''' <summary>Only digits and hyphens.</summary>
         Public Shared Function ValidateForNumberWithHyphen(ParamArray args() As Object) As Object
-            Return Nothing
+            Return System.Text.RegularExpressions.Regex.IsMatch(CStr(If(args(0), "")), "^[0-9-]*$")
         End Function
+        ''' <summary>A PAN: five letters, four digits, one letter.</summary>
         Public Shared Function ValidForPanNoFormat(ParamArray args() As Object) As Object
-            Return Nothing
+            Return System.Text.RegularExpressions.Regex.IsMatch(CStr(If(args(0), "")).ToUpper, "^[A-Z]{5}[0-9]{4}[A-Z]$")
         End Function
+        ''' <summary>Text that XML can carry as it is: no markup characters.</summary>
         Public Shared Function ValidateForXML(ParamArray args() As Object) As Object
-            Return Nothing
+            Return CStr(If(args(0), "")).IndexOfAny(New Char() {"<"c, ">"c, "&"c}) < 0
         End Function
     End Class
     Private Sub Edit_Data()
@@ -92,7 +99,9 @@ Partial Class Frm_CompanyMas
     Private Sub ShowRadComboValue(ByVal p1 As Object, ByVal p2 As Object)
     End Sub
     Private StringPool As Object
-    Friend WithEvents Tb_Roc As New TextBox
+    Friend NotInheritable Class Tb_Roc
+        Public Const Roc_Name As String = "Roc_Name"
+    End Class
     Friend NotInheritable Class UtilConstants
         Public Shared TRUE_VALUE As Object
         Public Shared CALENDAR As Object
@@ -108,7 +117,6 @@ Partial Class Frm_CompanyMas
     Private _Ds As DataSet
     Private _Ent As Object
     Private _Frm_Ent As Object
-    Private _XmlStructureBll As W23ACBLL.XmlStructureMas_BLL
     Private _dv As Object
     Private c_right As Object
     Private clscontrol As Object

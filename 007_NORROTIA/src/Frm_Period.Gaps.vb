@@ -5,9 +5,10 @@ Partial Class Frm_Period
             Return ""
         End Function
     End Class
-    Friend ID As Object
-    Friend NumberField As Object
+    Friend Const ID As String = "ID"
+    Friend Const Data As String = "Data"
+    Friend Const NumberField As String = ""
     Friend Const ReportData As String = ""
-    Friend WithEvents txt_117 As New TextBox
-    Friend WithEvents txt_118 As New TextBox
+    Friend Const txt_117 As String = ""
+    Friend Const txt_118 As String = ""
 End Class

@@ -13,7 +13,7 @@ Partial Class Frm_PrefanceShareCapital_MGT_7
     End Function
     Friend Sub Load_FormMGT7()
     End Sub
-    Friend Sub LoadData_preference2(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub LoadData_preference2()
     End Sub
     ' Message boxes carry the program name as their title.
     Friend ReadOnly Property msgHeading As String

@@ -26,7 +26,7 @@ Partial Class Frm_ShareCapital_MGT_7
     Private ___n14016934aaeb3931346dc771 As Object
     Private ___n1d2e36c0b4cdd850e7b387b3 As Object
     Private ___n1f18d650d205d71d934c3646 As Object
-    Private ___n2ecc640698d4b261e06ed01d As Object
+    Friend WithEvents ___n2ecc640698d4b261e06ed01d As New RadioButton
     Private ___n39d286a801db89a2f9790778 As Object
     Private ___n452ba1ddef80246c48be7690 As Object
     Private ___n58f7b0780592032e4d8602a3 As Object
@@ -34,7 +34,7 @@ Partial Class Frm_ShareCapital_MGT_7
     Private ___n60f36778672960a29dea1793 As Object
     Private ___n67586e98fad27da0b9968bc0 As Object
     Private ___n68aa2e2ee5dff96e3355e6c7 As Object
-    Private ___n7ca19a2994e0f667ba5e504e As Object
+    Friend WithEvents ___n7ca19a2994e0f667ba5e504e As New RadioButton
     Private ___n7cb7c4547cf2653590d7a9ac As Object
     Private ___n83891d7fe85c33e52c8b4e58 As Object
     Private ___n873003201bf934ec46e1bb3e As Object
@@ -62,7 +62,15 @@ Partial Class Frm_ShareCapital_MGT_7
     Private ___nffd2b38b328fe2e10d03587f As Object
     Private conYES As Object
     Private fkk As Object
-    Private Sub gdl(ByVal p1 As Object, ByVal p2 As Object, Optional ByVal p3 As Object = Nothing)
+    ' gdm passes each box with its key to the savedata overloads; gdm is the parameterless savedata.
+    Private Sub gdl(ByVal _TagId As String, ByVal txt As TextBox)
+        savedata(_TagId, txt)
+    End Sub
+    Private Sub gdl(ByVal _TagId As String, ByVal rdo1 As RadioButton, ByVal rdo2 As RadioButton)
+        savedata(_TagId, rdo1, rdo2)
+    End Sub
+    Private Sub savedata()
+        gdm()
     End Sub
     Friend WithEvents txt_R01C1 As New TextBox
     Friend WithEvents txt_R01C2 As New TextBox
@@ -143,4 +151,9 @@ Partial Class Frm_ShareCapital_MGT_7
 End Class
 Partial Class Frm_ShareCapital_MGT_7
     Private Delegate Sub delegate_no_params()
+End Class
+Partial Class Frm_ShareCapital_MGT_7
+    ' Called by name from the process button; no piece holds its steps.
+    Private Sub Process()
+    End Sub
 End Class

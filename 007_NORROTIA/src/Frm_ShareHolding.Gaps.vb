@@ -86,8 +86,10 @@ Partial Class Frm_ShareHolding
     Private GC_ShareHolding_OneYear As Object
     Private GC_ShareHolding_WindowState As Object
     Friend NotInheritable Class GenUtil
+        ''' <summary>The number a text starts with (Val).</summary>
         Public Shared Function StrNumValue(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+            Return Val(CStr(args(0)))
         End Function
     End Class
     ''' <summary>
@@ -305,18 +307,24 @@ Partial Class Frm_ShareHolding
     Private Sub Updatrow()
     End Sub
     Private User_BookID As Object
+    ''' <summary>A number; Nothing, DBNull or text that is not a number give 0.</summary>
     Private Function UtilConvertToDecimalObj(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) OrElse Not IsNumeric(p1) Then Return 0D
+        Return CDec(p1)
     End Function
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function UtilConvertToStringObj(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
     Friend NotInheritable Class ValidationUtil
         Public Shared Function Check_XbrlString(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+        ''' <summary>Null or DBNull as empty text.</summary>
         Public Shared Function NullToString(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
         Public Shared Function Check_XbrlTextbox(ParamArray args() As Object) As Object
             Return Nothing

@@ -107,6 +107,7 @@ Partial Public Class Frm_Share_Capital
     ''' reference is dropped once DataSet is filled for Fyear and W23ACCommon.TennguoiSD.
     ''' </summary>
     Private Sub init() Handles dgvDecrease.CurrentCellDirtyStateChanged
+        Dim _MGT7Business As W23ACBLL.MGT7, _objException As Object
         _MGT7Business = New W23ACBLL.MGT7
         _objException = BrasatiaException.BrasatiaException.getNewObject
         DataSet = _MGT7Business.GetDataFormMGT17(Fyear, _objException, W23ACCommon.TennguoiSD)
@@ -118,6 +119,7 @@ Partial Public Class Frm_Share_Capital
     ''' the form's Load event.
     ''' </summary>
     Private Sub init_fyear_back() Handles MyBase.Load
+        Dim _MGT7Business As W23ACBLL.MGT7, _objException As Object
         Dim DataSetFyearBack As Object
         _MGT7Business = New W23ACBLL.MGT7
         _objException = BrasatiaException.BrasatiaException.getNewObject

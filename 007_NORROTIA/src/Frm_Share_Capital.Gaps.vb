@@ -69,15 +69,25 @@ Partial Class Frm_Share_Capital
     End Sub
     Private Sub SavePreferenceShares()
     End Sub
-    Private Sub SeTXTVToTextbox(ByVal p1 As Object, ByVal p2 As Object)
+    ' The keyed cell fills of this form are the fso lookup.
+    Private Sub SeTXTVToTextbox(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
     End Sub
-    Private Sub SetCellValue(ByVal p1 As Object, ByVal p2 As Object)
+    ' The keyed cell fills of this form are the fso lookup.
+    Private Sub SetCellValue(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
     End Sub
-    Private Sub SetSavedValue(ByVal p1 As Object, ByVal p2 As Object)
+    ' The keyed cell fills of this form are the fso lookup.
+    Private Sub SetSavedValue(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
     End Sub
-    Private Sub SetSourceValue(ByVal p1 As Object, ByVal p2 As Object)
+    ' The keyed cell fills of this form are the fso lookup.
+    Private Sub SetSourceValue(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
     End Sub
-    Private Sub SetTextValueToTextBox(ByVal p1 As Object, ByVal p2 As Object)
+    ' The keyed cell fills of this form are the fso lookup.
+    Private Sub SetTextValueToTextBox(ByVal Datafield As String, ByVal txt As TextBox)
+        fso(Datafield, txt)
     End Sub
     Friend WithEvents Txt_R10 As New TextBox
     Friend WithEvents Txt_R10C4 As New TextBox
@@ -102,8 +112,6 @@ Partial Class Frm_Share_Capital
     Friend NotInheritable Class VarsV
         Public Shared MsgTitle As Object
     End Class
-    Private _MGT7Business As W23ACBLL.MGT7
-    Private _objException As Object
     Private Function aaqk() As Object
         Return Nothing
     End Function
@@ -124,8 +132,10 @@ Partial Class Frm_Share_Capital
     Private keyCollumn As Object
     Private m_rm As Object
     Private ngay_bao_cao As Object
+    ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
     Private Function subchknull(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return p2
+        Return p1
     End Function
     Private tagColumnpkh As Object
     Friend WithEvents tbinc As New TabPage

@@ -113,10 +113,10 @@ Partial Public Class Frm_Transdetails
             If Not FACCDT.Tables(A.k.sj(761089)) Is Nothing Then
                 ' Rows in this table block the delete, and only a message is shown.
                 If FACCDT.Tables(A.k.sj(761089)).Rows.Count > A.j.re(533780) Then
-                    MessageBox.Show(A.k.sj(761134), A.dy.vvc, A.j.re(533784), A.j.re(533788))
+                    MessageBox.Show(A.k.sj(761134), A.dy.vvc, CType(A.j.re(533784), MessageBoxButtons), CType(A.j.re(533788), MessageBoxIcon))
                 ElseIf _TRANS_BLL.deletedataTransdetails(CInt(cmbTrans.ItemData(cmbTrans.SelectedIndex)), A.dy.vvs, _web) = True Then
                     ClearFields()
-                    MessageBox.Show(A.k.sj(740445), A.dy.vvc, A.j.re(533792), A.j.re(533796))
+                    MessageBox.Show(A.k.sj(740445), A.dy.vvc, CType(A.j.re(533792), MessageBoxButtons), CType(A.j.re(533796), MessageBoxIcon))
                 End If
             End If
         End If

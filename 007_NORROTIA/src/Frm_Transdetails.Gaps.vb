@@ -116,4 +116,5 @@ Partial Class Frm_Transdetails
         If text Is Nothing OrElse IsDBNull(text) Then Return ""
         Return CStr(text).Replace("'", "''")
     End Function
+    Private Delegate Sub crpt_str(ByVal sender As Object, ByVal e As System.EventArgs)
 End Class

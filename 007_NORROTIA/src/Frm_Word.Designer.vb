@@ -508,7 +508,6 @@ Partial Class Frm_Word
         Me.btnAddComment = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnAddComment)
         Me.xrow = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.xrow)
         Me.btn_Sync = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Sync)
         Me.tgv_Taxonomy = New AdvancedDataGridView.TreeGridView()

@@ -54,7 +54,9 @@ Partial Class Frm_Word
     Friend Function fxCleanHtml(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Sub Close1(sender As Object, e As EventArgs)
+    ' Run on the UI thread by bgwClose once everything is saved: closes the window.
+    Friend Sub Close1()
+        Me.Close()
     End Sub
     Friend xrow As AdvancedDataGridView.TreeGridNode
     Friend Sub Fill_Data(ParamArray args() As Object)
@@ -67,7 +69,15 @@ Partial Class Frm_Word
     Friend Function dbReplaceQuote(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Sub UpdateDataFromWord(ParamArray args() As Object)
+    ' Puts the edited text of a bookmark into its row of the tagging tree (cell 9 holds the html).
+    Friend Sub UpdateDataFromWord(ByVal node As AdvancedDataGridView.TreeGridNode, ByVal html As String, ByVal tagId As Object)
+        If node Is Nothing Then Exit Sub
+        node.Cells(9).Value = html
+    End Sub
+
+    ' The same update for the current node of the tree, after the editor's text was changed.
+    Private Sub UpdateDataFromTagging(ByVal node As AdvancedDataGridView.TreeGridNode, ByVal html As String, ByVal tagId As Object)
+        UpdateDataFromWord(node, html, tagId)
     End Sub
     Friend Sub uniniTagging(ParamArray args() As Object)
     End Sub

@@ -1,28 +1,11 @@
 ' Members that the pieces of Frm_genrateMGT7 use and no piece declares, written from their callers.
 Partial Class Frm_genrateMGT7
-    Friend Sub AddControlsForModelsheet(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub AddControlsForModelsheet()
     End Sub
-    Friend NotInheritable Class AxHsegment
-        Public Const Text As String = ""
-    End Class
-    Friend NotInheritable Class AxOWC11_Incentive
-        Public Shared ActiveSheet As Object
-        Public Shared Function Export(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
-    Friend NotInheritable Class AxOWC11_Phy
-        Public Shared ActiveSheet As Object
-        Public Shared Function Export(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
-    Friend NotInheritable Class AxOWC11_Trustee
-        Public Shared ActiveSheet As Object
-        Public Shared Function Export(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
+    Friend WithEvents AxHsegment As New AxOWC11.AxSpreadsheet
+    Friend WithEvents AxOWC11_Incentive As New AxOWC11.AxSpreadsheet
+    Friend WithEvents AxOWC11_Phy As New AxOWC11.AxSpreadsheet
+    Friend WithEvents AxOWC11_Trustee As New AxOWC11.AxSpreadsheet
     Friend WithEvents chkCheck1 As New CheckBox
     Friend WithEvents chkCheck2 As New CheckBox
     Friend WithEvents chkCheck4 As New CheckBox
@@ -41,7 +24,7 @@ Partial Class Frm_genrateMGT7
     End Class
     Friend Function ConvertToInteger(ByVal value As Object) As Integer
         If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CInt(Val(CStr(value).Replace(",", "")))
+        Return CInt(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend NotInheritable Class cv
         Public Shared Function FullName(ParamArray args() As Object) As String
@@ -211,27 +194,11 @@ Partial Class Frm_genrateMGT7
     End Sub
     Public spr_detailofpenalty As Object
     Public spr_membersfromannualgenmtg As Object
-    Friend NotInheritable Class sprCapitalisation
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
-            Return Nothing
-        End Function
-    End Class
-    Friend NotInheritable Class sprChangeCapital
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
-            Return Nothing
-        End Function
-    End Class
-    Friend NotInheritable Class Spreadsheet1
-        Public Shared ActiveSheet As Object
-    End Class
-    Friend NotInheritable Class Spreadsheet2
-        Public Shared ActiveSheet As Object
-    End Class
-    Friend NotInheritable Class sprShareTransfer
-        Public Shared Function ActiveSheet(ParamArray args() As Object) As Object
-            Return Nothing
-        End Function
-    End Class
+    Friend WithEvents sprCapitalisation As New AxOWC11.AxSpreadsheet
+    Friend WithEvents sprChangeCapital As New AxOWC11.AxSpreadsheet
+    Friend WithEvents Spreadsheet1 As New AxOWC11.AxSpreadsheet
+    Friend WithEvents Spreadsheet2 As New AxOWC11.AxSpreadsheet
+    Friend WithEvents sprShareTransfer As New AxOWC11.AxSpreadsheet
     Friend Sub SubmitMemberData()
     End Sub
     Friend Const TBL_CapitalisationProfits As String = ""
@@ -258,4 +225,14 @@ Partial Class Frm_genrateMGT7
         Return False
     End Function
     Friend yrc As Object
+    Private Delegate Sub AddControlsDelegateForModelsheet()
+    Friend NotInheritable Class SR
+        Friend NotInheritable Class Messages
+            Public Shared ReadOnly Property MsgTitle As String
+                Get
+                    Return M_APP_NAME
+                End Get
+            End Property
+        End Class
+    End Class
 End Class

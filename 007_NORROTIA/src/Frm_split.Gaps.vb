@@ -3,7 +3,7 @@ Partial Class Frm_split
     Friend NotInheritable Class DataManager
         Public Shared CurrUsr As Object
     End Class
-    Friend Function NVS(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function NVS(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function

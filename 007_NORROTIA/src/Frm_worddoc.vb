@@ -130,6 +130,7 @@ Public Class Frm_worddoc
         End Try
     End Sub
     Private Sub SelectFiles()
+        Dim Frmwordinstance As Frm_Word
         If Lst_Doc.SelectedItems.Count > 0 Then
             ConnectLoadingControl()
             AssignLaws(M_OPEN_DOCUMENT_FILE)

@@ -1,10 +1,10 @@
 ' Members that the pieces of Frmregdir use and no piece declares, written from their callers.
 Partial Class Frmregdir
     Friend NotInheritable Class DCAPORTAL
-        Public Shared Function Callintellisign(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function Callintellisign(ParamArray args() As Object) As Object
+            Return Nothing
         End Function
-        Public Const Cls_DcaPortalentityAry As String = ""
+        Public Shared Cls_DcaPortalentityAry As New List(Of ClsDcaportal_entity)
         Public Shared Function DCAPortalData(ParamArray args() As Object) As String
             Return ""
         End Function

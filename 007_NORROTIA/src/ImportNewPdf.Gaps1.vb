@@ -111,8 +111,10 @@ Partial Class ImportNewPdf
     End Class
     Friend StrTableName_Element_AttributeData As Object
     Friend _AuditorData_ITR As Object
-    Friend Function ChangeToString(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function ChangeToString(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend strDsFENTARO As Object
     Friend con_NullDefault_Text As Object
@@ -236,8 +238,8 @@ Partial Class ImportNewPdf
     Friend StrFiled_Entity_Form18_AOC4 As Object
     Friend KTag_Entity_ID As Object
     Friend Kstring As Object
-    Friend Kyes_1 As Object
-    Friend Kno_0 As Object
+    Friend Kyes_1 As Integer = 1
+    Friend Kno_0 As Integer = 0
     Friend Nill As Object
     Friend Kreadmore_2 As Object
     Friend Kdate As Object

@@ -173,7 +173,7 @@ Partial Public Class MdiMain
             strServerDownloadPath = Application.StartupPath + My.Resources.ConfigMaxServerPath
             ' DownloadFile blocks until the transfer finishes and replaces any file already at the
             ' target path.
-            wc = New Net.WebClient()
+            wc = New System.Net.WebClient()
             wc.DownloadFile(Url, strServerDownloadPath)
 
         Catch ex As Exception

@@ -26,12 +26,17 @@ Partial Class MdiMain
         Return Nothing
     End Function
     Friend FirstCall As Object
-    Friend WithEvents gbln63A As New GroupBox
-    Friend WithEvents gbln63AWOCBooks As New GroupBox
-    Friend WithEvents gblnDemoVersion As New GroupBox
-    Friend WithEvents gblnNo As New GroupBox
-    Friend WithEvents gblnOnlyForSMCDemo As New GroupBox
-    Friend WithEvents gblnYes As New GroupBox
+    Friend gbln63A As Boolean
+    Friend gbln63AWOCBooks As Boolean
+    ' The demo flag is the program's own (set by the registration check).
+    Friend ReadOnly Property gblnDemoVersion As Boolean
+        Get
+            Return gg_IsDemo
+        End Get
+    End Property
+    Friend Const gblnNo As Integer = 0
+    Friend gblnOnlyForSMCDemo As Boolean
+    Friend Const gblnYes As Boolean = True
     Friend Const gEntityNumber As String = ""
     Friend GetassType As Object
     Friend GetBizsno As Object
@@ -77,7 +82,7 @@ Partial Class MdiMain
     Friend Const rstrCheckSubComp As String = ""
     Friend strBELocation As Object
     Friend Const strMaxServerPath As String = ""
-    Friend WithEvents table_transfer As New TabPage
+    Friend table_transfer As Object
     Friend Const tbldesigMaster As String = ""
     Friend Const tblFirmMaster As String = ""
     Friend Two As Object
@@ -129,7 +134,12 @@ Partial Class MdiMain
     Public FRM_FORM_2 As frm_Form2
     Public WithEvents qReso As New ListView
     Public refno As Integer
-    Public WithEvents tbcDocsCont As New TabControl
+    ' The document area: the same dock panel.
+    Public ReadOnly Property tbcDocsCont As WeifenLuo.WinFormsUI.DockPanel
+        Get
+            Return dockpanel
+        End Get
+    End Property
     Public WithEvents zml_trvMenu As New TreeView
     ' Avoids generating the XML twice: gives True when the named form has its XML generated already;
     ' nothing records that here, so it is always False.

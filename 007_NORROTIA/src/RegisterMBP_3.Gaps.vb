@@ -20,11 +20,15 @@ Partial Class RegisterMBP_3
         Public Shared wrongDatecolum As Object
     End Class
     Friend NotInheritable Class ClsUtility
+        ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function CheckNull(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            Return args(0)
         End Function
+        ''' <summary>Null or DBNull as empty text.</summary>
         Public Shared Function NullToString(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
         Public Shared Function SetMdiParent(ParamArray args() As Object) As Object
             Return Nothing
@@ -34,8 +38,9 @@ Partial Class RegisterMBP_3
         End Function
     End Class
     Friend NotInheritable Class ClsValidation
+        ''' <summary>True when the value reads as a number.</summary>
         Public Shared Function IsNumber(ParamArray args() As Object) As Object
-            Return Nothing
+            Return args(0) IsNot Nothing AndAlso Not IsDBNull(args(0)) AndAlso IsNumeric(args(0))
         End Function
     End Class
     Friend NotInheritable Class MForm

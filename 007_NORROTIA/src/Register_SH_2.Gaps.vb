@@ -1,7 +1,15 @@
 ' Members that the pieces of Register_SH_2 use and no piece declares, written from their callers.
 Partial Class Register_SH_2
     Friend Function ATOSNULL(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+        ' Value converted to the kind the second argument names ("String"/"c" for text, else a
+        ' number); Nothing and DBNull give "" or 0.
+        Dim value As Object = If(args.Length > 0, args(0), Nothing)
+        Dim kind As String = If(args.Length > 1 AndAlso args(1) IsNot Nothing, CStr(args(1)), "String").Trim.ToLower
+        Dim asText As Boolean = (kind = "string" OrElse kind = "c" OrElse kind = "str" OrElse kind = "text")
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(asText, CObj(""), CObj(0))
+        If asText Then Return CStr(value)
+        If TypeOf value Is Date Then Return value
+        Return Val(CStr(value).Replace(",", ""))
     End Function
     Friend NotInheritable Class dp
         Public Shared cwfb_SHReports As Object

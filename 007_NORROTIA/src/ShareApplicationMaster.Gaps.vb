@@ -15,8 +15,10 @@ Partial Class frm_ShareApplicationMaster
     Private Function ReturnPositionType(ByVal p1 As Object) As Object
         Return Nothing
     End Function
-    Private Function ReturnValueSingle(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A stored value, or the given default when it is Nothing or DBNull.</summary>
+    Private Function ReturnValueSingle(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Private iMalaysiaCode As Object
     Private iNO_OF_DirectorID As Object

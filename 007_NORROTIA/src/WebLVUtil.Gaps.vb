@@ -1,13 +1,15 @@
 ' Members that the pieces of WebLVUtil use and no piece declares, written from their callers.
 Partial Class WebLVUtil
+    ' Windows list-view and header-control messages and flags (commctrl.h); SendMessageA is used,
+    ' so the ANSI header messages apply. CMB_NWS marks "no column sorted yet".
     Friend NotInheritable Class Win
-        Public Const CMB_NWS As String = ""
-        Public Const HDF_LEFT As String = ""
-        Public Const HDF_SORTDOWN As String = ""
-        Public Const HDF_SORTUP As String = ""
-        Public Const HDI_FROMAT As String = ""
-        Public Const HDM_GETITEM As String = ""
-        Public Const HDM_SETITEM As String = ""
-        Public Const LVM_GETHEADER As String = ""
+        Public Const CMB_NWS As Integer = -1
+        Public Const HDF_LEFT As Integer = 0
+        Public Const HDF_SORTDOWN As Integer = &H200
+        Public Const HDF_SORTUP As Integer = &H400
+        Public Const HDI_FROMAT As Integer = &H4
+        Public Const HDM_GETITEM As Integer = &H1203
+        Public Const HDM_SETITEM As Integer = &H1204
+        Public Const LVM_GETHEADER As Integer = &H101F
     End Class
 End Class

@@ -2,8 +2,10 @@
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class ClsRtf
     Friend NotInheritable Class EN
+        ''' <summary>Null or DBNull as empty text.</summary>
         Public Shared Function GetStringValue(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
     End Class
     Friend NotInheritable Class W23ACCom

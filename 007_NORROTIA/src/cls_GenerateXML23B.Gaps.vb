@@ -16,8 +16,10 @@ Partial Class cls_GenerateXML23B
         Return Nothing
     End Function
     Private NOT_CHECKED_ATTR_VRT_LINE As Object
-    Private Function NullValue(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
-        Return Nothing
+    ''' <summary>A stored value, or the given default when it is Nothing or DBNull.</summary>
+    Private Function NullValue(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value
     End Function
     Private objClient As Object
 End Class

@@ -1,11 +1,21 @@
 ' Members that the pieces of cls_GenerateXML_FormINC22 use and no piece declares, written from their callers.
 Partial Class cls_GenerateXML_FormINC22
     Friend Function fCommon_ConvertValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+        ' Value converted to the kind the second argument names ("String"/"c" for text, else a
+        ' number); Nothing and DBNull give "" or 0.
+        Dim value As Object = If(args.Length > 0, args(0), Nothing)
+        Dim kind As String = If(args.Length > 1 AndAlso args(1) IsNot Nothing, CStr(args(1)), "String").Trim.ToLower
+        Dim asText As Boolean = (kind = "string" OrElse kind = "c" OrElse kind = "str" OrElse kind = "text")
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(asText, CObj(""), CObj(0))
+        If asText Then Return CStr(value)
+        If TypeOf value Is Date Then Return value
+        Return Val(CStr(value).Replace(",", ""))
     End Function
     Friend cnst_DataType_Integer As Object
-    Friend Function fCommon_ConvertToString(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function fCommon_ConvertToString(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend cnst_Tab_FORM22_INC As Object
     Friend cnst_DataType_String As Object
@@ -32,7 +42,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_AddressID As Object
     Friend cnst_Filter_AddressID As Object
     Friend cnst_Filter_Person As Object
-    Friend cnst_str_Desig_1 As Object
+    Friend cnst_str_Desig_1 As Integer = 1
     Friend cnst_Tab_Description_Master As Object
     Friend cnst_DataType_Decimal As Object
     Friend cnst_str_ASSESSOR_PAN As Object
@@ -108,7 +118,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend NotInheritable Class cnst_str_Jurisdiction_Detail_1
         Public Shared Trim As Object
     End Class
-    Friend cnst_str_Jurisdiction_Col_1 As Object
+    Friend cnst_str_Jurisdiction_Col_1 As Integer = 1
     Friend NotInheritable Class cnst_str_Jurisdiction_Detail_2
         Public Shared Trim As Object
     End Class
@@ -125,7 +135,7 @@ Partial Class cls_GenerateXML_FormINC22
         Public Shared Trim As Object
     End Class
     Friend cnst_Filter_Option_Field As Object
-    Friend cnst_str_Choice_1 As Object
+    Friend cnst_str_Choice_1 As Integer = 1
     Friend cnst_str_Choice_2 As Object
     Friend NotInheritable Class cnst_str_Master_Description
         Public Shared Trim As Object
@@ -135,7 +145,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend NotInheritable Class cnst_str_Country_1
         Public Shared Trim As Object
     End Class
-    Friend cnst_Filter_Country_1 As Object
+    Friend cnst_Filter_Country_1 As Integer = 1
     Friend NotInheritable Class cnst_str_Country_2
         Public Shared Trim As Object
     End Class
@@ -151,11 +161,11 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_Status_Note As Object
     Friend cnst_str_Desig_9 As Object
     Friend cnst_str_Category As Object
-    Friend cnst_str_Category_1 As Object
+    Friend cnst_str_Category_1 As Integer = 1
     Friend cnst_str_Category_2 As Object
     Friend cnst_str_Category_3 As Object
     Friend cnst_str_Category_4 As Object
-    Friend cnst_str_Option_1 As Object
+    Friend cnst_str_Option_1 As Integer = 1
     Friend cnst_str_Option_2 As Object
     Friend gco_UserContext As Object
 End Class

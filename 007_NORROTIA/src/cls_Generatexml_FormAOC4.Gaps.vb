@@ -47,7 +47,7 @@ Partial Class cls_Generatexml_FormAOC4
     Friend cnsStatusYes As Object
     Friend Function ConvertToDecimal(ByVal value As Object) As Decimal
         If value Is Nothing OrElse IsDBNull(value) Then Return 0
-        Return CDec(Val(CStr(value).Replace(",", "")))
+        Return CDec(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend Const CPYear As String = ""
     Friend Function CreateTabSpace(ByVal arg1 As Object) As Object
@@ -73,11 +73,7 @@ Partial Class cls_Generatexml_FormAOC4
     Friend divcashFLow As Object
     Friend Const Document_Source As String = ""
     Friend Const Document_Type As String = ""
-    Friend NotInheritable Class dsStructure
-        Public Shared Function Tables(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
+    Friend dsStructure As DataSet
     Friend Const E20300 As String = ""
     Friend Element_Name As Object
     Friend Eo2001 As Object
@@ -94,7 +90,7 @@ Partial Class cls_Generatexml_FormAOC4
             Return ""
         End Function
     End Class
-    Friend Function FixNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function FixNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -254,7 +250,7 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Const PitchBori7A As String = ""
     Friend Const PsumConInvest As String = ""
     Friend R20300 As Object
-    Friend Function RmvNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function RmvNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -263,12 +259,7 @@ Partial Class cls_Generatexml_FormAOC4
     End Function
     Friend Row_Num As Object
     Friend Row_Span As Object
-    Friend NotInheritable Class sbXml
-        Public Shared Function Append(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Const ToString As String = ""
-    End Class
+    Friend sbXml As New System.Text.StringBuilder
     Friend Const SeqNo As String = ""
     Friend So2001 As Object
     Friend So2003 As Object
@@ -344,4 +335,9 @@ Partial Class cls_Generatexml_FormAOC4
     ' Unit markers of the amount walk: no unit and the empty unit element.
     Public Const NoUnit As String = ""
     Public Const EmptyUnit As String = ""
+    ' The reporting currency's primary unit name; no setting holds it here.
+    Friend NotInheritable Class Currency
+        Public Shared PrimaryUnit As String = ""
+        Public Shared SecondaryUnit As String = ""
+    End Class
 End Class

@@ -27,7 +27,7 @@ Partial Public Class cls_ImportForm23AC
     ''' message box.
     ''' </summary>
     Private Sub NewTag_CF(ByVal FormKind As String)
-        Dim DtAddinTag As String
+        Dim DtAddinTag As BrasatiaException.BrasatiaException
         ' This single FinancialTag_BLL object collects every record that this method adds through
         ' AddfinTag. The same object runs Insert at the end, so all records built in one call
         ' reach Insert together, in the order they were added.

@@ -315,7 +315,7 @@ Partial Public Class cls_ImportForm23AC
                         ' When save_Ccf returns False, nothing further runs and no message is
                         ' shown; only the final Dispose happens.
                         If save_Ccf() = True Then
-                            determine_context()
+                            determine_context("FormCCF")
 
                             save_contexts()
 

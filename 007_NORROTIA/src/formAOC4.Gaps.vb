@@ -164,8 +164,10 @@ Partial Class formAOC4
     Private wbdatadellmsg As Object
     Private wbplschkDtlAgustB1 As Object
     Private wbstk_country As Object
-    Private Function xFld(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A record field for the sheet; DBNull gives "" for the string kind, else 0.</summary>
+    Private Function xFld(ByVal value As Object, ByVal kind As Object) As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(TypeOf kind Is String, CObj(""), CObj(0))
+        Return value
     End Function
 End Class
 Partial Class formAOC4

@@ -236,7 +236,7 @@ Partial Class frm_ACCADT
         CType(Me.AxFramerControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.cobtext = New WebControl.WebCombo()
         Me.Controls.Add(Me.cobtext)
-        Me.Tempvalue2 = New WebControl.WebCombo()
+        Me.Tempvalue2 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.Tempvalue2)
         Me.cobtext = New WebControl.WebCombo()
         Me.Controls.Add(Me.cobtext)

@@ -8,10 +8,10 @@ Partial Class frm_AuthorisedCapital
     End Class
     Private Sub ResizeListViewColumns(ByVal p1 As Object)
     End Sub
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function ToSafeString(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
-    Private frm_Master_Share_IncDec As frm_ShareIncreaseDecrease
-    Private frm_ShareFolio As frm_ShareFolioSetting
     Private msg_title As Object
 End Class

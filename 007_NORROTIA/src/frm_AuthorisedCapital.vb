@@ -832,6 +832,7 @@ Public Class frm_AuthorisedCapital
     ''' dropped and everything is reloaded.
     ''' </summary>
     Private Sub btn_ShareSetting_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_ShareSetting.Click
+        Dim frm_ShareFolio As frm_ShareFolioSetting
         If mSelectIndex > 0 Then
             frm_ShareFolio = New frm_ShareFolioSetting()
             frm_ShareFolio.Sendoption("Share Folio Setting", mSelectIndex, 1)
@@ -852,6 +853,7 @@ Public Class frm_AuthorisedCapital
     ''' share count reflects new allocations.
     ''' </summary>
     Private Sub btn_IncreaseORDecrease_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_IncreaseORDecrease.Click
+        Dim frm_Master_Share_IncDec As frm_ShareIncreaseDecrease
         If (Authid <> 0) Then
             frm_Master_Share_IncDec = New frm_ShareIncreaseDecrease
             frm_Master_Share_IncDec.Sendoption("Share Allocation", Authid, 1)
@@ -887,6 +889,7 @@ Public Class frm_AuthorisedCapital
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
+        Dim frm_Master_Share_IncDec As frm_ShareIncreaseDecrease
 
         ' The selected row's Id replaces Authid. With no selection, the previous Authid is used.
         If lst_AuthCap.SelectedItems.Count > 0 Then
@@ -944,6 +947,7 @@ Public Class frm_AuthorisedCapital
     ''' increase/decrease rows cached before it opened.
     ''' </summary>
     Private Sub ShareFolioSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShareFolioSetting.Click
+        Dim frm_ShareFolio As frm_ShareFolioSetting
         If lst_AuthCap.SelectedItems.Count > 0 Then
             Authid = CInt(Val(lst_AuthCap.SelectedItems.Item(0).SubItems.Item(0).Text))
         End If

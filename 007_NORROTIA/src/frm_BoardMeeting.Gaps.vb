@@ -16,7 +16,7 @@ Partial Class frm_BoardMeeting
         Public Const Signature As String = ""
         Public Const Subcommittee As String = ""
     End Class
-    Friend Function CheckNothing(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function CheckNothing(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -38,21 +38,8 @@ Partial Class frm_BoardMeeting
     Friend Function IsNotNull(ByVal value As Object) As Boolean
         Return Not (value Is Nothing OrElse IsDBNull(value))
     End Function
-    Friend NotInheritable Class lvwBrdResolution
-        Public Shared Function FindItemWithText(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Shared Items As Object
-        Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
-    Friend NotInheritable Class lvwTaskDetails
-        Public Shared Items As Object
-        Public Shared Function LVWCtlProperty(ParamArray args() As Object) As String
-            Return ""
-        End Function
-    End Class
+    Friend WithEvents lvwBrdResolution As New ListView
+    Friend WithEvents lvwTaskDetails As New ListView
     Friend NotInheritable Class Mc
         Public Const VersionStr As String = ""
         Public Const str_MasterResolution As String = ""
@@ -81,3 +68,15 @@ Partial Class frm_BoardMeeting
         Public Const DELETE_FLAG_DELETED As String = ""
     End Class
 End Class
+
+' The list view set-up the board meeting screen applies to its lists: detail view, whole-row
+' selection and grid lines.
+Friend Module BoardMeetingListViewSetup
+    <System.Runtime.CompilerServices.Extension()>
+    Friend Sub LVWCtlProperty(ByVal lv As ListView)
+        lv.View = View.Details
+        lv.FullRowSelect = True
+        lv.GridLines = True
+        lv.HideSelection = False
+    End Sub
+End Module

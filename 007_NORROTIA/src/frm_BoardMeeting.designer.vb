@@ -1626,7 +1626,7 @@ Partial Class frm_BoardMeeting
         Me.Controls.Add(Me.DGBRDetails)
         Me.DataGridView_Attend = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.DataGridView_Attend)
-        Me.lsv_SubJectMeet = New WebControl.WebCombo()
+        Me.lsv_SubJectMeet = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lsv_SubJectMeet)
         Me.btn_addSubJectMeeting = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_addSubJectMeeting)
@@ -1656,7 +1656,7 @@ Partial Class frm_BoardMeeting
         Me.Controls.Add(Me.txt_pickup3)
         Me.chk_showAttend = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.chk_showAttend)
-        Me.chk_Resolu = New WebControl.WebCombo()
+        Me.chk_Resolu = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.chk_Resolu)
         Me.lbl_TopicCount = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_TopicCount)
@@ -1692,18 +1692,15 @@ Partial Class frm_BoardMeeting
         Me.Controls.Add(Me.TreeView1)
         Me.rbNotAvail = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rbNotAvail)
-        Me.menureject = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.menureject)
+        Me.menureject = New System.Windows.Forms.ContextMenuStrip()
         Me.txtBx_MPresent = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtBx_MPresent)
         Me.txtBx_MApp = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtBx_MApp)
         Me.txtBx_Total = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtBx_Total)
-        Me.cms_Available = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.cms_Available)
-        Me.cms_Apt = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.cms_Apt)
+        Me.cms_Available = New System.Windows.Forms.ContextMenuStrip()
+        Me.cms_Apt = New System.Windows.Forms.ContextMenuStrip()
         Me.txtBx_Other = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtBx_Other)
         Me.lblStatus = New System.Windows.Forms.Label()
@@ -1821,7 +1818,7 @@ Partial Class frm_BoardMeeting
     Friend WithEvents btn_mnually As System.Windows.Forms.Button
     Friend WithEvents DGBRDetails As GenericDataGridView.GenericDataGridView
     Friend WithEvents DataGridView_Attend As GenericDataGridView.GenericDataGridView
-    Friend WithEvents lsv_SubJectMeet As WebControl.WebCombo
+    Friend WithEvents lsv_SubJectMeet As System.Windows.Forms.ListView
     Friend WithEvents btn_addSubJectMeeting As System.Windows.Forms.Button
     Friend WithEvents txtchang_SubJectname As WebControl.WebTextBox
     Friend WithEvents txtSetS_SubJectMeeting As WebControl.WebTextBox
@@ -1836,7 +1833,7 @@ Partial Class frm_BoardMeeting
     Friend WithEvents txt_pickup4 As WebControl.WebTextBox
     Friend WithEvents txt_pickup3 As WebControl.WebTextBox
     Friend WithEvents chk_showAttend As System.Windows.Forms.CheckBox
-    Friend WithEvents chk_Resolu As WebControl.WebCombo
+    Friend WithEvents chk_Resolu As System.Windows.Forms.ListView
     Friend WithEvents lbl_TopicCount As System.Windows.Forms.Label
     Friend WithEvents ListView2 As System.Windows.Forms.ListView
     Friend WithEvents btnUpdate As System.Windows.Forms.Button
@@ -1854,12 +1851,12 @@ Partial Class frm_BoardMeeting
     Friend WithEvents dtpTimeNotice As System.Windows.Forms.DateTimePicker
     Friend WithEvents TreeView1 As System.Windows.Forms.ListView
     Friend WithEvents rbNotAvail As WebControl.WebRadioButton
-    Friend WithEvents menureject As WebControl.WebTextBox
+    Friend WithEvents menureject As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents txtBx_MPresent As WebControl.WebTextBox
     Friend WithEvents txtBx_MApp As WebControl.WebTextBox
     Friend WithEvents txtBx_Total As WebControl.WebTextBox
-    Friend WithEvents cms_Available As WebControl.WebTextBox
-    Friend WithEvents cms_Apt As WebControl.WebTextBox
+    Friend WithEvents cms_Available As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cms_Apt As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents txtBx_Other As WebControl.WebTextBox
     Friend WithEvents lblStatus As System.Windows.Forms.Label
 End Class

@@ -5,12 +5,13 @@ Partial Class frm_BoardMeetingList
         Public Shared Function getDb(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+        ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function IfNull(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            Return args(0)
         End Function
     End Class
     Private p_MsgTitle As Object
     Private p_Userlogin As Object
-    Private p_frmBoardMeeting As frm_BoardMeeting
     Private p_frmmain As Object
 End Class

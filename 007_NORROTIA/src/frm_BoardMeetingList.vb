@@ -126,6 +126,7 @@ Public Class frm_BoardMeetingList
     ''' Opens a blank editor as an MDI child of p_frmmain, then closes this list.
     ''' </summary>
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
+        Dim p_frmBoardMeeting As frm_BoardMeeting
         p_frmBoardMeeting = New frm_BoardMeeting()
         p_frmBoardMeeting.MdiParent = p_frmmain
         p_frmBoardMeeting.Sendoption()
@@ -220,6 +221,7 @@ Public Class frm_BoardMeetingList
     ''' this list.
     ''' </summary>
     Private Sub lvw_BoardMasterList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvw_BoardMasterList.DoubleClick
+        Dim p_frmBoardMeeting As frm_BoardMeeting
         p_frmBoardMeeting = New frm_BoardMeeting()
         p_frmBoardMeeting.MdiParent = p_frmmain
         p_frmBoardMeeting.Sendoption(CInt(Me.lvw_BoardMasterList.FocusedItem.SubItems(4).Text))

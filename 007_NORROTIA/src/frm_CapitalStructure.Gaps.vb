@@ -35,3 +35,12 @@ Partial Class frm_CapitalStructure
     Friend Sub AmountCalc(ParamArray args() As Object)
     End Sub
 End Class
+
+Partial Class frm_CapitalStructure
+    Private Delegate Sub DelegateSetControlValue()
+
+    ' DataSave run through the delegate from the worker: the same as pressing Save.
+    Private Sub DataSave()
+        DataSave(Nothing, EventArgs.Empty)
+    End Sub
+End Class

@@ -9,18 +9,19 @@ Partial Class frm_CertList
     Friend Const directronbrdM_DIRPAN As String = ""
     Friend Const directronbrdM_TBL As String = ""
     Friend NotInheritable Class dummyvariable
-        Public Const glbcompanyID As String = ""
+        Public Shared glbcompanyID As Object
         Public Shared glbfrmadmpwd As Object
         Public Const glbmessageheader As String = ""
         Public Shared glbopendialog As Object
-        Public Const glbuninst As String = ""
+        Public Shared glbuninst As Object
     End Class
     Friend NotInheritable Class Et_datetocurrent
-        Public Shared Function get_date_from_ticks(ParamArray args() As Object) As String
-            Return ""
+        ' Dates are stored as ticks.
+        Public Shared Function get_date_from_ticks(ByVal ticks As Long) As Date
+            Return New Date(ticks)
         End Function
-        Public Shared Function get_date_in_ticks(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function get_date_in_ticks(ByVal value As Object) As Long
+            Return CDate(value).Ticks
         End Function
     End Class
     Friend NotInheritable Class retrieval_status

@@ -6,7 +6,7 @@ Partial Class frm_DetailswrtCompaniesNew
             Return M_APP_NAME
         End Get
     End Property
-    Friend Function ConvertNull_EmptyStr(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function ConvertNull_EmptyStr(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function

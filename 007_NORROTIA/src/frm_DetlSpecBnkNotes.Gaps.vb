@@ -2,11 +2,11 @@
 Partial Class frm_DetlSpecBnkNotes
     Friend Const Col_Data As String = "Data"
     Friend Const Col_ID As String = "ID"
-    Friend Function cstr_d(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function cstr_d(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
-    Friend WithEvents gb_Archive As New GroupBox
+    Friend gb_Archive As Boolean
     Friend Const GC_COL_ELEMENTNAME As String = ""
     Friend Const GC_MSG_ENTER_DATA As String = ""
     Friend Const GC_MSG_RCD_SAVED As String = ""

@@ -27,21 +27,21 @@ Partial Class frm_ExtractMinutBM
         Public Const GR_BM As String = ""
         Public Const State_DeleteAll As String = ""
     End Class
-    Friend Const COL_COMMON_DATA_CID As String = ""
-    Friend Const COL_COMMON_DATA_CODE As String = ""
-    Friend Const COL_COMMON_DATA_FLAG_C3 As String = ""
-    Friend Const COL_COMMON_DATA_Flag_N1 As String = ""
-    Friend Const COL_COMMON_DATA_FLAG_N2 As String = ""
-    Friend COL_COMMON_DATA_Name As Object
-    Friend Const COL_COMMON_DATA_OID As String = ""
-    Friend Const COL_COMMON_DATA_PID As String = ""
-    Friend Const COL_COMMON_DATA_TAG_DESC As String = ""
-    Friend Const COL_COMMON_DATA_TAG_NAME As String = ""
-    Friend Const COL_COMMON_DATA_TAG_NAME1 As String = ""
+    Friend Const COL_COMMON_DATA_CID As String = "CID"
+    Friend Const COL_COMMON_DATA_CODE As String = "CODE"
+    Friend Const COL_COMMON_DATA_FLAG_C3 As String = "FLAG_C3"
+    Friend Const COL_COMMON_DATA_Flag_N1 As String = "Flag_N1"
+    Friend Const COL_COMMON_DATA_FLAG_N2 As String = "FLAG_N2"
+    Friend Const COL_COMMON_DATA_Name As String = "Name"
+    Friend Const COL_COMMON_DATA_OID As String = "OID"
+    Friend Const COL_COMMON_DATA_PID As String = "PID"
+    Friend Const COL_COMMON_DATA_TAG_DESC As String = "TAG_DESC"
+    Friend Const COL_COMMON_DATA_TAG_NAME As String = "TAG_NAME"
+    Friend Const COL_COMMON_DATA_TAG_NAME1 As String = "TAG_NAME1"
     Friend COL_COMMON_DATA_TAG_TYPE As Object
     Friend COL_COMMON_DATA_TAG_TYPE1 As Object
-    Friend Const COL_COMMON_DATA_TAG_VALUE As String = ""
-    Friend Const COL_COMMON_DATA_Temp_ID As String = ""
+    Friend Const COL_COMMON_DATA_TAG_VALUE As String = "TAG_VALUE"
+    Friend Const COL_COMMON_DATA_Temp_ID As String = "Temp_ID"
     Friend Const COL_SCHEDULE_GRD_MAS_IS_UNCHECK As String = ""
     Public columnHeader10 As System.Windows.Forms.ColumnHeader
     Public columnHeader11 As System.Windows.Forms.ColumnHeader
@@ -58,10 +58,9 @@ Partial Class frm_ExtractMinutBM
     Friend Const cZERO As String = ""
     Friend Sub DeleteTemplateMinutes(ByVal arg1 As Object)
     End Sub
-    Friend NotInheritable Class docDefalut
-        Public Shared DocPanel As Object
-    End Class
-    Public drag_SelByDragDrop As Object
+    Friend docDefalut As Object
+    ' The clipboard format name of the list items dragged between the two lists.
+    Public drag_SelByDragDrop As String = "SelByDragDrop"
     Friend dsMeet As DataSet
     Friend NotInheritable Class enmTAGNAME
         Public Const EBALANCESHEET As String = "EBALANCESHEET"
@@ -75,7 +74,7 @@ Partial Class frm_ExtractMinutBM
     Friend Function GetPara(ByVal arg1 As Object) As String
         Return ""
     End Function
-    Friend Function GetStringValueFromObject(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function GetStringValueFromObject(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -116,4 +115,9 @@ Partial Class frm_ExtractMinutBM
             Return M_APP_NAME
         End Get
     End Property
+    Friend Const COL_SCHEDULE_DATA_ID As String = "ID"
+    Friend Const COL_SCHEDULE_DATA_Agreement_Details As String = "Agreement_Details"
+    Friend Const COL_SCHEDULE_DATA_Debenture_Details As String = "Debenture_Details"
+    Friend Const COL_SCHEDULE_DATA_Debenture_No As String = "Debenture_No"
+    Friend Const COL_SCHEDULE_DATA_Debenture_Amount As String = "Debenture_Amount"
 End Class

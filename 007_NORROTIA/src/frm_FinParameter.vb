@@ -563,6 +563,7 @@ Partial Public Class frm_FinParameter
     ''' disposed; otherwise the existing one is focused. This form closes in every case.
     ''' </summary>
     Private Sub btn_guid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_NView.Click
+        Dim frmFinancialParameters As frm_FinancialParameters
         If frmFinancialParameters Is Nothing Then
             frmFinancialParameters = New frm_FinancialParameters()
             frmFinancialParameters.MdiParent = MainMDIForm

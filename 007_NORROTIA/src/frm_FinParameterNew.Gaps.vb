@@ -15,8 +15,10 @@ Partial Class frm_FinParameterNew
     Private Sub SetTitleCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
     End Sub
     Private WC2013 As Object
-    Private Function astr(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
-        Return Nothing
+    ''' <summary>A stored value; Nothing or DBNull gives 0 for kind "I" and "" otherwise.</summary>
+    Private Function astr(ByVal value As Object, Optional ByVal kind As String = "") As Object
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(kind = "I", CObj(0), CObj(""))
+        Return value
     End Function
     Private orderFin As Object
 End Class

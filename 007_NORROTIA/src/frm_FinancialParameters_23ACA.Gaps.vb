@@ -13,3 +13,7 @@ Partial Class frm_FinancialParameters_23ACA
     Private cFinancialParameter As Object
     Private cFinancialParameter_Memo As Object
 End Class
+''' <summary>Message texts the screen names through NORROTIA.cLanguage.</summary>
+Friend NotInheritable Class cLanguage
+    Public Const RecordSaved As String = "Record saved successfully."
+End Class

@@ -39,8 +39,10 @@ Partial Class frm_FinancialTagging
             Public Shared ToUpper As Object
         End Class
     End Class
-    Friend Function clear_space(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function clear_space(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend NotInheritable Class colIndex
         Public Shared prevYearValue As Object
@@ -48,8 +50,13 @@ Partial Class frm_FinancialTagging
         Public Shared costCode As Object
     End Class
     Friend NotInheritable Class WV
-        Public Shared Function getFormatedEmptyAmount(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function getFormatedEmptyAmount(ParamArray args() As Object) As Double
+            ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+            ' an amount in brackets is negative.
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+            Dim s As String = CStr(args(0)).Replace(",", "").Trim
+            If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+            Return Val(s)
         End Function
         Public Shared Function Checker(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -68,14 +75,23 @@ Partial Class frm_FinancialTagging
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend NotInheritable Class CEnvi
-        Public Shared Function convtoNumeric(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function convtoNumeric(ParamArray args() As Object) As Double
+            ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+            ' an amount in brackets is negative.
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+            Dim s As String = CStr(args(0)).Replace(",", "").Trim
+            If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+            Return Val(s)
         End Function
-        Public Shared Function convSingleQuat(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function convSingleQuat(ParamArray args() As Object) As String
+            ' Text with each single quote doubled, for a filter or SQL literal.
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0)).Replace("'", "''")
         End Function
-        Public Shared Function GetValueFromNormal(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function GetValueFromNormal(ParamArray args() As Object) As String
+            ' Text of a value: Nothing and DBNull give "".
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
     End Class
     Friend Function GetChildNodeByName(ParamArray args() As Object) As Object
@@ -86,8 +102,13 @@ Partial Class frm_FinancialTagging
         Public Shared Equal_To As Object
     End Class
     Friend NotInheritable Class CommonBLL
-        Public Shared Function GetDecimalValue(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function GetDecimalValue(ParamArray args() As Object) As Double
+            ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+            ' an amount in brackets is negative.
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+            Dim s As String = CStr(args(0)).Replace(",", "").Trim
+            If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+            Return Val(s)
         End Function
         Public Shared Function DatabaseValue(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -96,8 +117,13 @@ Partial Class frm_FinancialTagging
             Return If(args.Length > 0, args(0), Nothing)
         End Function
     End Class
-    Friend Function get_DoubleValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function get_DoubleValue(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend NotInheritable Class GridColumnCode
         Public Shared xbrlAmountTwo As Object
@@ -105,21 +131,40 @@ Partial Class frm_FinancialTagging
         Public Shared xbrlAmountone As Object
         Public Shared xbrlxbrlqName As Object
     End Class
-    Friend Function aeconvert(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function aeconvert(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
-    Friend Function StringEnteredByUser(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function StringEnteredByUser(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
-    Friend Function ReturnStringFromNullString(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function ReturnStringFromNullString(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
-    Friend Function cellValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function cellValue(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend NotInheritable Class ClsStr
-        Public Shared Function ReturnNumber(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function ReturnNumber(ParamArray args() As Object) As Double
+            ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+            ' an amount in brackets is negative.
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+            Dim s As String = CStr(args(0)).Replace(",", "").Trim
+            If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+            Return Val(s)
         End Function
     End Class
     Friend FinancialTaggingTable As Object
@@ -143,15 +188,20 @@ Partial Class frm_FinancialTagging
     End Class
     Friend FinancialTaggingColname_Amount As Object
     Friend NotInheritable Class WINFORMS
-        Public Shared Zero As Object
-        Public Shared One As Object
+        Public Shared Zero As Integer = 0
+        Public Shared One As Integer = 1
     End Class
-    Friend Function AmountField(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function AmountField(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend NotInheritable Class FVT
-        Public Shared NONE As Object
-        Public Shared THREE As Object
+        Public Shared NONE As Integer = 0
+        Public Shared THREE As Integer = 3
     End Class
     Friend NotInheritable Class WIA_Common
         Public NotInheritable Class clsString
@@ -175,7 +225,7 @@ Partial Class frm_FinancialTagging
     End Class
     Friend CF2_COL As Object
     Friend CF1_COL As Object
-    Friend Integer_0 As Object
+    Friend Integer_0 As Integer = 0
     Friend Function get_SelectedRowNode(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
@@ -185,14 +235,24 @@ Partial Class frm_FinancialTagging
     Friend Function get_SelectedRoleName(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function getformatedamount(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function getformatedamount(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend Function AccessNodeFromHierarchy(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function TakeNumberValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function TakeNumberValue(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend NotInheritable Class ModuleValue
         Public Shared FALSE_VALUE As Object
@@ -200,7 +260,15 @@ Partial Class frm_FinancialTagging
         Public Shared CONST_DURATION As Object
     End Class
     Friend Function ConvertValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+        ' Value converted to the kind the second argument names ("String"/"c" for text, else a
+        ' number); Nothing and DBNull give "" or 0.
+        Dim value As Object = If(args.Length > 0, args(0), Nothing)
+        Dim kind As String = If(args.Length > 1 AndAlso args(1) IsNot Nothing, CStr(args(1)), "String").Trim.ToLower
+        Dim asText As Boolean = (kind = "string" OrElse kind = "c" OrElse kind = "str" OrElse kind = "text")
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(asText, CObj(""), CObj(0))
+        If asText Then Return CStr(value)
+        If TypeOf value Is Date Then Return value
+        Return Val(CStr(value).Replace(",", ""))
     End Function
     Friend Function RefereceParentNode(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -211,11 +279,21 @@ Partial Class frm_FinancialTagging
     Friend Function Get_NodeFromGuid(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function fSignAmount_CSV(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function fSignAmount_CSV(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
-    Friend Function aari(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function aari(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend Function FieldValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -223,18 +301,24 @@ Partial Class frm_FinancialTagging
     Friend Function FinancialTag_ExistRow(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function xmlNodeText(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function xmlNodeText(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend ELEMENTNAME_COL As Object
     Friend typeDouble As Object
-    Friend Function EscapeQuote(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function EscapeQuote(ParamArray args() As Object) As String
+        ' Text with each single quote doubled, for a filter or SQL literal.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0)).Replace("'", "''")
     End Function
     Friend mColHiddenElementName As Object
     Friend NotInheritable Class clsCommon
-        Public Shared Function getString(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function getString(ParamArray args() As Object) As String
+            ' Text of a value: Nothing and DBNull give "".
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
         Public Shared Function ReadFile(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -248,24 +332,35 @@ Partial Class frm_FinancialTagging
     Friend NotInheritable Class C_TN
         Public Shared tn_Financial_Tagging As Object
     End Class
-    Friend Function RemoveTSep(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function RemoveTSep(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend Function GetNodeByElementName(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function ReturnEmptyStrIfNull1(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function ReturnEmptyStrIfNull1(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend TTagData As Object
-    Friend DECIMAL_ONE As Object
-    Friend DECIMAL_NONE As Object
+    Friend DECIMAL_ONE As Integer = 1
+    Friend DECIMAL_NONE As Integer = 0
     Friend Rw As Object
-    Friend Function fUnSignAmount_CSV(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function fUnSignAmount_CSV(ParamArray args() As Object) As Double
+        ' Number in a value without its sign: Nothing, DBNull and blank give 0.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Return Math.Abs(Val(CStr(args(0)).Replace(",", "").Replace("(", "").Replace(")", "").Trim))
     End Function
-    Friend Function Null_To_Value(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function Null_To_Value(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend Col_ReportID_AllNonDetailedTags As Object
     Friend GRDTYP_PAGE As Object
@@ -282,8 +377,10 @@ Partial Class frm_FinancialTagging
     Friend ColIndex_ElName As Object
     Friend Sub GetPostingTypeID(ParamArray args() As Object)
     End Sub
-    Friend Function Clean(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function Clean(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend NotInheritable Class e_AccountPolicyGridIndex
         Public Shared CurrentYearAmount As Object
@@ -381,15 +478,15 @@ Partial Class frm_FinancialTagging
     End Sub
     Friend prnConString As Object
     Friend prnMessage As Object
-    Friend Double_0 As Object
-    Friend Double_mOne As Object
+    Friend Double_0 As Integer = 0
+    Friend Double_mOne As Integer = -1
     Friend unmapTag As Object
     Friend applyTag As Object
     Friend Col_ElementName3 As Object
     Friend FinancialTaggingColname_ID As Object
     Friend ColIndex_ThisYear_rowData As Object
     Friend PrevYear_rowData_FromStEquity As Object
-    Friend Number_Zero As Object
+    Friend Number_Zero As Integer = 0
     Friend ACM_PropertyPlantAndEquipment As Object
     Friend ACM_NonCurrentAssetsAtFairValue As Object
     Friend Sub calculate_Getguid(ParamArray args() As Object)
@@ -564,8 +661,10 @@ Partial Class frm_FinancialTagging
     End Function
     Friend Sub jco(ParamArray args() As Object)
     End Sub
-    Friend Function CleanValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function CleanValue(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend Sub Node_Post_Before(ParamArray args() As Object)
     End Sub
@@ -737,7 +836,7 @@ Partial Class frm_FinancialTagging
     Friend Sub load_arra_value_list(ParamArray args() As Object)
     End Sub
     Friend StrColumn_LeadCode As Object
-    Friend int_Zero As Object
+    Friend int_Zero As Integer = 0
     Friend str_tag_code As Object
     Friend DblColumn_YearValue As Object
     Friend DblColumn_YearPriorValue As Object
@@ -1077,4 +1176,21 @@ Partial Class frm_FinancialTagging
     Private Sub OperationCompleted()
         Me.Refresh()
     End Sub
+End Class
+
+Partial Class frm_FinancialTagging
+    ' Text helpers the template sums use (str.Keep_SqlInjection, str.GetValue).
+    Friend NotInheritable Class str
+        ' A value for a filter literal: single quotes doubled.
+        Public Shared Function Keep_SqlInjection(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return CStr(value).Replace("'", "''")
+        End Function
+
+        ' The value, or defaultValue when it is Nothing, DBNull or blank.
+        Public Shared Function GetValue(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse CStr(value).Trim = "" Then Return defaultValue
+            Return value
+        End Function
+    End Class
 End Class

@@ -702,31 +702,18 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.btnCancel)
         Me.MyBalloon = New System.Windows.Forms.ToolTip()
         Me.pARow = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow)
         Me.pARow2 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow2)
         Me.pARow3 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow3)
         Me.pARow4 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow4)
         Me.pARow5 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow5)
         Me.pARow6 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pARow6)
         Me.pSubRow1 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pSubRow1)
         Me.pSubRow2 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.pSubRow2)
         Me.tmprwDbr = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.tmprwDbr)
         Me.tmprwCdr = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.tmprwCdr)
         Me.tmpRFprvRwDbr = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.tmpRFprvRwDbr)
         Me.tmpPrvRwCdr5 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.tmpPrvRwCdr5)
         Me.tmpPrvRwDbr6 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.tmpPrvRwDbr6)
         Me.UiGradientPanel1 = New UIComponents.GradientPanel()
         Me.tableLayoutPanel = New System.Windows.Forms.TableLayoutPanel()
         Me.Controls.Add(Me.tableLayoutPanel)
@@ -787,21 +774,13 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.btn_JumptoDoc)
         Me.barnes = New AdvancedDataGridView.TreeGridColumn()
         Me.child1 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.child1)
         Me.nodeG4 = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.nodeG4)
         Me.newnode = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.newnode)
         Me.cn = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.cn)
         Me.nodeTotal = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.nodeTotal)
         Me.nodeChild = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.nodeChild)
         Me.nodeCur = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.nodeCur)
         Me.nodePrev = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me.nodePrev)
         Me.GradientPanel2 = New UIComponents.GradientPanel()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.Controls.Add(Me.Panel4)
@@ -849,14 +828,10 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.axframeworknc)
         Me.dg_details_competitor = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.dg_details_competitor)
-        Me.validStatusList = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.validStatusList)
-        Me.noteOptionList = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.noteOptionList)
-        Me.tranOptionList = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.tranOptionList)
-        Me.numCalcList = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.numCalcList)
+        Me.validStatusList = New ArrayList()
+        Me.noteOptionList = New ArrayList()
+        Me.tranOptionList = New ArrayList()
+        Me.numCalcList = New ArrayList()
         Me.CostumerActionsIDC1 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.CostumerActionsIDC1)
         Me.CostumerActionsIDC2 = New WebControl.WebTextBox()
@@ -901,12 +876,9 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.Button7)
         Me.CMBSwap = New WebControl.WebTextBox()
         Me.Controls.Add(Me.CMBSwap)
-        Me.arr_nodeDetail = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.arr_nodeDetail)
-        Me.arr_nodeTitle = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.arr_nodeTitle)
-        Me.arr_nodeHead = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.arr_nodeHead)
+        Me.arr_nodeDetail = New ArrayList()
+        Me.arr_nodeTitle = New ArrayList()
+        Me.arr_nodeHead = New ArrayList()
         Me.tgvFinancialTag = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tgvFinancialTag)
         Me.spdFinancialData = New AxOWC11.AxSpreadsheet()
@@ -957,10 +929,10 @@ Partial Class frm_FinancialTagging
     Friend WithEvents cms_treegridview_insert_Delete As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents axframeworknc As AxOWC11.AxSpreadsheet
     Friend WithEvents dg_details_competitor As AxOWC11.AxSpreadsheet
-    Friend WithEvents validStatusList As WebControl.WebTextBox
-    Friend WithEvents noteOptionList As WebControl.WebTextBox
-    Friend WithEvents tranOptionList As WebControl.WebTextBox
-    Friend WithEvents numCalcList As WebControl.WebTextBox
+    Friend validStatusList As ArrayList
+    Friend noteOptionList As ArrayList
+    Friend tranOptionList As ArrayList
+    Friend numCalcList As ArrayList
     Friend WithEvents CostumerActionsIDC1 As WebControl.WebTextBox
     Friend WithEvents CostumerActionsIDC2 As WebControl.WebTextBox
     Friend WithEvents AccountID_ As WebControl.WebTextBox
@@ -983,9 +955,9 @@ Partial Class frm_FinancialTagging
     Friend WithEvents PoPEdit As WebControl.WebTextBox
     Friend WithEvents Button7 As System.Windows.Forms.Button
     Friend WithEvents CMBSwap As WebControl.WebTextBox
-    Friend WithEvents arr_nodeDetail As WebControl.WebTextBox
-    Friend WithEvents arr_nodeTitle As WebControl.WebTextBox
-    Friend WithEvents arr_nodeHead As WebControl.WebTextBox
+    Friend arr_nodeDetail As ArrayList
+    Friend arr_nodeTitle As ArrayList
+    Friend arr_nodeHead As ArrayList
     Friend WithEvents tgvFinancialTag As AdvancedDataGridView.TreeGridView
     Friend WithEvents spdFinancialData As AxOWC11.AxSpreadsheet
     Friend WithEvents DSOFramer1 As AxOWC11.AxSpreadsheet

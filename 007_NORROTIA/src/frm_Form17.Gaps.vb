@@ -5,8 +5,10 @@ Partial Class frm_Form17
     Private ApplicationIDGLOBAL As Object
     Private Sub ApplyTheme(ByVal p1 As Object)
     End Sub
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function CloseNull(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
     Private ColumnDP1C As Object
     Private ColumnDP4C As Object
@@ -141,4 +143,20 @@ Partial Class frm_Form17
     Friend WithEvents txtdtedadhsn As New TextBox
     Friend WithEvents txtspacein As New TextBox
     Friend WithEvents txtssgdadhsn As New TextBox
+End Class
+Partial Class frm_Form17
+    ''' <summary>The two-choice load for check boxes, the same rule as the radio version.</summary>
+    Private Sub LoadOption(ByVal LblObj As Label, ByVal objOpt1 As CheckBox, ByVal objOpt2 As CheckBox)
+        If _Data Is Nothing Then Return
+        If _Data.Tables(Table_Form17) Is Nothing Then Return
+        Dim rowTT As DataRow() = _Data.Tables(Table_Form17).Select(ColumnDP1C & LblObj.Tag & ColumnDP4C)
+        If rowTT.Length > 0 Then
+            If CheckNull(rowTT(0)(ColumnDP8C), NullDefault) = 1 Then
+                objOpt1.Checked = True
+            ElseIf CheckNull(rowTT(0)(ColumnDP8C), NullDefault) = 2 Then
+                objOpt2.Checked = True
+            End If
+            objOpt1.Tag = CheckNull(rowTT(0)(ColumnDP5C), NullDefault)
+        End If
+    End Sub
 End Class

@@ -72,8 +72,10 @@ Partial Class frm_Form18
         Return Nothing
     End Function
     Private Lg_cf2 As Object
-    Private Function StrDir(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+    ''' <summary>A stored id or code as a number; Nothing, DBNull and empty text give 0.</summary>
+    Private Function StrDir(ByVal value As Object, ByVal kind As String) As Long
+        If value Is Nothing OrElse IsDBNull(value) OrElse CStr(value).Trim = "" Then Return 0
+        Return CLng(Val(CStr(value)))
     End Function
     Private Tp_ACO As Object
     Private Tp_com_niente As Object
@@ -94,8 +96,10 @@ Partial Class frm_Form18
     Private _ds_Designation As Object
     Private _ds_Form66_Roc As Object
     Private _ds_User As Object
-    Private Function a_p(ByVal p1 As Object) As Object
-        Return Nothing
+    ' Stored text of a detail row: DBNull or Nothing read as empty text.
+    Private Function a_p(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
     Private cb5301130 As Object
     Friend WithEvents cbo4001120 As New ComboBox
@@ -105,17 +109,11 @@ Partial Class frm_Form18
     Friend WithEvents cbo4301180 As New ComboBox
     Friend WithEvents cbo4301232138 As New ComboBox
     Private cboreg00124 As Object
-    Private d_lab_cod As Object
-    Friend WithEvents d_lab_txt As New TextBox
-    Private d_lab_value As Object
-    Private Sub hqb(ByVal p1 As Object, ByVal p2 As Object)
-    End Sub
-    Private Sub hqc(ByVal p1 As Object, ByVal p2 As Object)
-    End Sub
-    Private Sub hqd(ByVal p1 As Object, ByVal p2 As Object)
-    End Sub
-    Private ic_1 As Object
-    Private ic_2 As Object
+    Private d_lab_cod As String = ""
+    Private d_lab_txt As String = ""
+    Private d_lab_value As String = ""
+    Private ic_1 As String = ""
+    Private ic_2 As String = ""
     Friend WithEvents lb_006 As New Label
     Friend WithEvents lb_007 As New Label
     Friend WithEvents lb_008 As New Label
@@ -146,14 +144,14 @@ Partial Class frm_Form18
     Friend WithEvents lb_033 As New Label
     Friend WithEvents lb_057 As New Label
     Friend WithEvents lb_248 As New Label
-    Private msg_cap As Object
-    Private n_int As Object
-    Private nnc_int As Object
-    Private no_int As Object
-    Private obj_det_al As Object
-    Private obj_det_pr As Object
-    Private obj_ut As Object
-    Private pnc_int As Object
+    Private msg_cap As String = ""
+    Private Const n_int As Integer = 2
+    Private Const nnc_int As Integer = 4
+    Private Const no_int As Integer = 0
+    Private obj_det_al As String = ""
+    Private obj_det_pr As String = ""
+    Private obj_ut As String = ""
+    Private Const pnc_int As Integer = 3
     Friend WithEvents rb400702 As New RadioButton
     Friend WithEvents rb400704 As New RadioButton
     Friend WithEvents rb400706 As New RadioButton
@@ -175,9 +173,9 @@ Partial Class frm_Form18
     Private rbt5301 As Object
     Private Sub setLastDisplayData()
     End Sub
-    Private si_int As Object
-    Private tp_num As Object
-    Private tp_str As Object
+    Private Const si_int As Integer = 1
+    Private Const tp_num As Integer = 0
+    Private Const tp_str As String = ""
     Friend WithEvents txt4301110 As New TextBox
     Friend WithEvents txt4301111 As New TextBox
     Friend WithEvents txt4301122 As New TextBox
@@ -199,8 +197,8 @@ Partial Class frm_Form18
     Private x_CRMI As Object
     Private x_CRPL As Object
     Private x_NER As Object
-    Private x_vero As Object
-    Private x_vuoto As Object
+    Private Const x_vero As Boolean = True
+    Private Const x_vuoto As Integer = 0
 End Class
 Partial Class frm_Form18
     ''' <summary>
@@ -217,5 +215,62 @@ Partial Class frm_Form18
                 End If
             End If
         End If
+    End Sub
+End Class
+Partial Class frm_Form18
+    ' Load direction of the saves above: each finds the row whose fbs_cd is the label's Tag in
+    ' ds_Form18_2 and shows its DataInput1, keeping ele_name in the Tag the save reads back.
+    Private Function hqRow(ByVal lbx As System.Windows.Forms.Label) As DataRow
+        If Me.ds_Form18_2 Is Nothing OrElse Me.ds_Form18_2.Tables("data") Is Nothing Then Return Nothing
+        Dim f As DataRow() = Me.ds_Form18_2.Tables("data").Select("fbs_cd = '" & CStr(lbx.Tag) & "'")
+        If f.Length = 0 Then Return Nothing
+        Return f(0)
+    End Function
+    ''' <summary>Radio groups: the stored "1", "2" ... checks that button; "0" checks none.</summary>
+    Private Sub hqRadios(ByVal lbx As System.Windows.Forms.Label, ByVal rbx() As System.Windows.Forms.RadioButton)
+        Dim r As DataRow = hqRow(lbx)
+        If r Is Nothing Then Return
+        Dim v As Long = StrDir(r("DataInput1"), "Tag")
+        For i As Integer = 0 To rbx.Length - 1
+            rbx(i).Checked = (v = i + 1)
+        Next
+        rbx(0).Tag = StrDir(r("ele_name"), "Tag")
+    End Sub
+    Private Sub hpz(ByVal lbx As System.Windows.Forms.Label, ByVal rbx1 As System.Windows.Forms.RadioButton, ByVal rbx2 As System.Windows.Forms.RadioButton)
+        hqRadios(lbx, New System.Windows.Forms.RadioButton() {rbx1, rbx2})
+    End Sub
+    Private Sub hqa(ByVal lbx As System.Windows.Forms.Label, ByVal ParamArray rbx() As System.Windows.Forms.RadioButton)
+        hqRadios(lbx, rbx)
+    End Sub
+    ''' <summary>Combos: the stored value is the ItemData of the chosen item.</summary>
+    Private Sub hqCombo(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        Dim r As DataRow = hqRow(lbx)
+        If r Is Nothing Then Return
+        Dim v As String = If(IsDBNull(r("DataInput1")), "", CStr(r("DataInput1")))
+        For i As Integer = 0 To cmb.ItemData.Count - 1
+            If CStr(cmb.ItemData(i)) = v Then cmb.SelectedIndex = i : Exit For
+        Next
+        cmb.Tag = StrDir(r("ele_name"), "Tag")
+    End Sub
+    Private Sub hqb(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqc(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqd(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqe(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqf(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqg(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
+    End Sub
+    Private Sub hqh(ByVal lbx As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
+        hqCombo(lbx, cmb)
     End Sub
 End Class

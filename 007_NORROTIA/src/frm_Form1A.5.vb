@@ -406,7 +406,7 @@ Partial Public Class frm_Form1A
         If e.KeyCode = A.j.re(29812) Then
 
             If CType(lstv_Statn_Promotr_registred, ListView).SelectedItems.Count > A.j.re(29816) Then
-                If MessageBox.Show(A.k.sj(244162), WC_Confirmation, A.j.re(29820), A.j.re(29824), A.j.re(29828)) = A.j.re(29832) Then
+                If MessageBox.Show(A.k.sj(244162), WC_Confirmation, CType(A.j.re(29820), MessageBoxButtons), CType(A.j.re(29824), MessageBoxIcon), CType(A.j.re(29828), MessageBoxDefaultButton)) = A.j.re(29832) Then
                     ' Only rows whose ID column exceeds the compared value are recorded in
                     ' gAl_PromoterIDs; other rows are just removed from the view.
                     If fn_IsNull(CType(lstv_Statn_Promotr_registred, ListView).SelectedItems.Item(A.j.re(29836)).SubItems(A.j.re(29840)).Text, A.k.sj(220912)) > A.j.re(29844) Then
@@ -491,7 +491,7 @@ Partial Public Class frm_Form1A
         If CType(rb_State_Proposed, RadioButton).Checked Then
             If CType(lstv_Statn_Promotr_registred, ListView).Items.Count = A.j.re(29948) Then
                 CType(tabctrl_Appointment, TabControl).SelectTab(A.j.re(29952))
-                Dim x As DialogResult = MessageBox.Show(A.k.sj(244247), WC_Confirmation, A.j.re(29956), A.j.re(29960))
+                Dim x As DialogResult = MessageBox.Show(A.k.sj(244247), WC_Confirmation, CType(A.j.re(29956), MessageBoxButtons), CType(A.j.re(29960), MessageBoxIcon))
                 Dim f As Boolean = CType(lstv_Statn_Promotr_registred, ListView).Focus()
                 fn_check_No_Director_Add_State = A.j.re(29964) <> 0
                 Exit Function
@@ -537,11 +537,11 @@ Partial Public Class frm_Form1A
             fn_Update_Saved_ID(ri_Inserted_ID)
             w23_wait.Close()
             Windows.Forms.Application.DoEvents()
-            Dim dlgResult As DialogResult = MessageBox.Show(A.k.sj(244417), WC_Confirmation, A.j.re(29972), A.j.re(29976))
+            Dim dlgResult As DialogResult = MessageBox.Show(A.k.sj(244417), WC_Confirmation, CType(A.j.re(29972), MessageBoxButtons), CType(A.j.re(29976), MessageBoxIcon))
         Else
             w23_wait.Close()
             Windows.Forms.Application.DoEvents()
-            Dim dlgError As DialogResult = MessageBox.Show(aobjInsertException.DatabaseError, WC_Confirmation, A.j.re(29980), A.j.re(29984))
+            Dim dlgError As DialogResult = MessageBox.Show(aobjInsertException.DatabaseError, WC_Confirmation, CType(A.j.re(29980), MessageBoxButtons), CType(A.j.re(29984), MessageBoxIcon))
         End If
 
         aobjDataLayer = Nothing 'release object

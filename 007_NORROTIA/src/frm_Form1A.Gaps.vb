@@ -18,7 +18,7 @@ Partial Class frm_Form1A
     Friend ActivVha As Object
     Friend Sub Afficher_Form1A_NonBloquant(ByVal arg1 As Object)
     End Sub
-    Friend Function aGiaTri(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -76,7 +76,7 @@ Partial Class frm_Form1A
     End Class
     Friend Sub fn_After_Save()
     End Sub
-    Friend Function fn_IsNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function fn_IsNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
@@ -92,7 +92,7 @@ Partial Class frm_Form1A
         Return Nothing
     End Function
     Friend WithEvents gb_Address_New As New GroupBox
-    Friend WithEvents gblnMakerChecker As New GroupBox
+    Friend gblnMakerChecker As Object
     Friend WithEvents groupBox8 As New GroupBox
     Friend WithEvents grp_reg_office_detail As New GroupBox
     Friend Const gstrCINFCRN As String = ""
@@ -274,7 +274,12 @@ Partial Class frm_Form1A
     Friend WithEvents txtTenCuaThanhVien As New TextBox
     Friend WithEvents txtTheLoaiHoatDong As New TextBox
     Friend WithEvents txtWebsiteLHC As New TextBox
-    Friend Const WC_Confirmation As String = ""
+    ' Message boxes carry the program name as their title.
+    Friend ReadOnly Property WC_Confirmation As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend NotInheritable Class WebAIRBL
         Public Const ApplicationNAme As String = ""
     End Class
@@ -282,4 +287,5 @@ Partial Class frm_Form1A
     Friend Function ws_ROC_Code() As Object
         Return Nothing
     End Function
+    Private Delegate Sub LoadDelegate()
 End Class

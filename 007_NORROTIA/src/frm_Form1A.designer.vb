@@ -123,9 +123,9 @@ Partial Class frm_Form1A
     Friend WithEvents lstv_Add_Appoint_Director_Post As System.Windows.Forms.ListView
     Friend WithEvents bg_worker1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents btn_Add_People As System.Windows.Forms.Button
-    Friend WithEvents lstv_Statn_Promotr_registred As WebControl.WebTextBox
-    Friend WithEvents rd_Address_New As System.Windows.Forms.CheckBox
-    Friend WithEvents rd_AddressFromPICC As System.Windows.Forms.CheckBox
+    Friend WithEvents lstv_Statn_Promotr_registred As System.Windows.Forms.ListView
+    Friend WithEvents rd_Address_New As System.Windows.Forms.RadioButton
+    Friend WithEvents rd_AddressFromPICC As System.Windows.Forms.RadioButton
     Friend WithEvents btn_Submit_XBRL As System.Windows.Forms.Button
     Friend WithEvents chk_Save_Form1A As WebControl.WebRadioButton
     Friend WithEvents cmbField41 As WebControl.WebCombo
@@ -991,11 +991,11 @@ Partial Class frm_Form1A
         Me.bg_worker1 = New System.ComponentModel.BackgroundWorker()
         Me.btn_Add_People = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Add_People)
-        Me.lstv_Statn_Promotr_registred = New WebControl.WebTextBox()
+        Me.lstv_Statn_Promotr_registred = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lstv_Statn_Promotr_registred)
-        Me.rd_Address_New = New System.Windows.Forms.CheckBox()
+        Me.rd_Address_New = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.rd_Address_New)
-        Me.rd_AddressFromPICC = New System.Windows.Forms.CheckBox()
+        Me.rd_AddressFromPICC = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.rd_AddressFromPICC)
         Me.btn_Submit_XBRL = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Submit_XBRL)
@@ -1274,11 +1274,11 @@ Partial Class frm_Form1A
         Me.Controls.Add(Me.cmb_state_reg_office_detail)
         Me.cmb_state_reg_office_detail_One = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmb_state_reg_office_detail_One)
-        Me.drpChargeInMCA_Activeinall = New WebControl.WebCheckBox()
+        Me.drpChargeInMCA_Activeinall = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.drpChargeInMCA_Activeinall)
-        Me.drpChargeInMCA_Partiallysatisfied = New WebControl.WebCheckBox()
+        Me.drpChargeInMCA_Partiallysatisfied = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.drpChargeInMCA_Partiallysatisfied)
-        Me.drpChargeInMCA_Memorandumofsatisfactiononly = New WebControl.WebCheckBox()
+        Me.drpChargeInMCA_Memorandumofsatisfactiononly = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.drpChargeInMCA_Memorandumofsatisfactiononly)
         Me.drpChargeInMCA_Fullysatisfied = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.drpChargeInMCA_Fullysatisfied)
@@ -1298,7 +1298,7 @@ Partial Class frm_Form1A
         Me.Controls.Add(Me.txtCPDaHuyNiemYet)
         Me.txtSoLanThayDoiGPKD_Truong = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtSoLanThayDoiGPKD_Truong)
-        Me.dataGrid_C = New WebControl.WebCombo()
+        Me.dataGrid_C = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.dataGrid_C)
         Me.txt_sodong_m = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_sodong_m)
@@ -1551,9 +1551,9 @@ Partial Class frm_Form1A
     Friend WithEvents cmb_Purpose_Designation As WebControl.WebCombo
     Friend WithEvents cmb_state_reg_office_detail As WebControl.WebCombo
     Friend WithEvents cmb_state_reg_office_detail_One As WebControl.WebCombo
-    Friend WithEvents drpChargeInMCA_Activeinall As WebControl.WebCheckBox
-    Friend WithEvents drpChargeInMCA_Partiallysatisfied As WebControl.WebCheckBox
-    Friend WithEvents drpChargeInMCA_Memorandumofsatisfactiononly As WebControl.WebCheckBox
+    Friend WithEvents drpChargeInMCA_Activeinall As System.Windows.Forms.RadioButton
+    Friend WithEvents drpChargeInMCA_Partiallysatisfied As System.Windows.Forms.RadioButton
+    Friend WithEvents drpChargeInMCA_Memorandumofsatisfactiononly As System.Windows.Forms.RadioButton
     Friend WithEvents drpChargeInMCA_Fullysatisfied As WebControl.WebCheckBox
     Friend WithEvents dgPrommember As WebControl.WebCombo
     Friend WithEvents dgDirMaster As WebControl.WebCombo
@@ -1563,7 +1563,7 @@ Partial Class frm_Form1A
     Friend WithEvents txtCPDaNiemYet As WebControl.WebTextBox
     Friend WithEvents txtCPDaHuyNiemYet As WebControl.WebTextBox
     Friend WithEvents txtSoLanThayDoiGPKD_Truong As WebControl.WebTextBox
-    Friend WithEvents dataGrid_C As WebControl.WebCombo
+    Friend WithEvents dataGrid_C As System.Windows.Forms.ListView
     Friend WithEvents txt_sodong_m As WebControl.WebTextBox
     Friend WithEvents lisViewHoatDong As WebControl.WebCombo
     Friend WithEvents chkngaygiaodichtrongky As System.Windows.Forms.DateTimePicker

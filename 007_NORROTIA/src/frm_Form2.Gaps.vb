@@ -1,7 +1,15 @@
 ' Members that the pieces of frm_Form2 use and no piece declares, written from their callers.
 Partial Class frm_Form2
     Friend Function F2DE0CB(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+        ' Value converted to the kind the second argument names ("String"/"c" for text, else a
+        ' number); Nothing and DBNull give "" or 0.
+        Dim value As Object = If(args.Length > 0, args(0), Nothing)
+        Dim kind As String = If(args.Length > 1 AndAlso args(1) IsNot Nothing, CStr(args(1)), "String").Trim.ToLower
+        Dim asText As Boolean = (kind = "string" OrElse kind = "c" OrElse kind = "str" OrElse kind = "text")
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(asText, CObj(""), CObj(0))
+        If asText Then Return CStr(value)
+        If TypeOf value Is Date Then Return value
+        Return Val(CStr(value).Replace(",", ""))
     End Function
     Friend dp_listview_Form2_SecuritiesAllottedCash As Object
     Friend NotInheritable Class glb
@@ -12,7 +20,7 @@ Partial Class frm_Form2
             Return If(args.Length > 0, args(0), Nothing)
         End Function
     End Class
-    Friend lblCheck As Object
+    Friend lblCheck As New Label
     Friend NotInheritable Class CommonFunc
         Public Shared Function NzValue(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -22,24 +30,24 @@ Partial Class frm_Form2
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend dtMain As DataSet
-    Friend lblGroupA As Object
-    Friend lblGroupB As Object
-    Friend lblGroupC As Object
-    Friend lblGroupD As Object
-    Friend lblGroupE As Object
-    Friend lblGroupF As Object
-    Friend lblGroupG As Object
+    Friend lblGroupA As New Label
+    Friend lblGroupB As New Label
+    Friend lblGroupC As New Label
+    Friend lblGroupD As New Label
+    Friend lblGroupE As New Label
+    Friend lblGroupF As New Label
+    Friend lblGroupG As New Label
     Friend NotInheritable Class cn
         Public Shared YES As Object
         Public Shared NO As Object
     End Class
-    Friend lblGroupH As Object
-    Friend lblGroupJ As Object
+    Friend lblGroupH As New Label
+    Friend lblGroupJ As New Label
     Friend __nba2aef4e8af127c8f0356848 As Object
     Friend __n7a4f21b2c6b9c69afb76b227 As Object
     Friend Form2_BLLMgr As W23ACBLL.Form2_BLL
     Friend DESIGNATION_DTLS_TABLE As Object
-    Friend LBL_APP_TITLE As Object
+    Friend LBL_APP_TITLE As New Label
     Friend Function getValueFromMRM(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
@@ -61,58 +69,58 @@ Partial Class frm_Form2
     Friend CONST_ADD_NOTEAPPLICABLE_ID As Object
     Friend Sub SetDefault(ParamArray args() As Object)
     End Sub
-    Friend lblDate1 As Object
-    Friend lblDate2 As Object
-    Friend lblDate3 As Object
-    Friend lblOption As Object
+    Friend lblDate1 As New Label
+    Friend lblDate2 As New Label
+    Friend lblDate3 As New Label
+    Friend lblOption As New Label
     Friend optOption As Object
-    Friend chkItem3 As Object
-    Friend chkItem4 As Object
-    Friend chkItem9 As Object
-    Friend chkItem10 As Object
-    Friend chkItem11 As Object
-    Friend chkItem12 As Object
-    Friend lblDetail1 As Object
+    Friend chkItem3 As New CheckBox
+    Friend chkItem4 As New CheckBox
+    Friend chkItem9 As New CheckBox
+    Friend chkItem10 As New CheckBox
+    Friend chkItem11 As New CheckBox
+    Friend chkItem12 As New CheckBox
+    Friend lblDetail1 As New Label
     Friend ctlDetail1 As Object
-    Friend lblDetail2 As Object
+    Friend lblDetail2 As New Label
     Friend ctlDetail2 As Object
-    Friend lblCombo As Object
-    Friend cmbCombo As Object
-    Friend txtText4 As Object
-    Friend txtGroupA2 As Object
-    Friend txtGroupA3 As Object
-    Friend txtGroupA4 As Object
-    Friend txtGroupB2 As Object
-    Friend txtGroupB3 As Object
-    Friend txtGroupB4 As Object
-    Friend txtGroupC1 As Object
-    Friend txtGroupC2 As Object
-    Friend txtGroupC3 As Object
-    Friend txtGroupC4 As Object
-    Friend txtGroupD2 As Object
-    Friend txtGroupD3 As Object
-    Friend txtGroupD4 As Object
-    Friend txtGroupE2 As Object
-    Friend txtGroupE3 As Object
-    Friend txtGroupE4 As Object
-    Friend txtGroupF1 As Object
-    Friend txtGroupF2 As Object
-    Friend txtGroupF3 As Object
-    Friend txtGroupF4 As Object
-    Friend txtText5 As Object
-    Friend txtText6 As Object
-    Friend txtGroupG1 As Object
-    Friend txtGroupG2 As Object
-    Friend txtGroupG3 As Object
-    Friend txtGroupG4 As Object
-    Friend txtGroupH1 As Object
-    Friend txtGroupH2 As Object
-    Friend txtGroupH3 As Object
-    Friend lblGroupI As Object
-    Friend txtGroupI1 As Object
-    Friend txtGroupJ1 As Object
-    Friend txtGroupJ2 As Object
-    Friend txtGroupJ3 As Object
+    Friend lblCombo As New Label
+    Friend cmbCombo As New WebControl.WebCombo
+    Friend txtText4 As New TextBox
+    Friend txtGroupA2 As New TextBox
+    Friend txtGroupA3 As New TextBox
+    Friend txtGroupA4 As New TextBox
+    Friend txtGroupB2 As New TextBox
+    Friend txtGroupB3 As New TextBox
+    Friend txtGroupB4 As New TextBox
+    Friend txtGroupC1 As New TextBox
+    Friend txtGroupC2 As New TextBox
+    Friend txtGroupC3 As New TextBox
+    Friend txtGroupC4 As New TextBox
+    Friend txtGroupD2 As New TextBox
+    Friend txtGroupD3 As New TextBox
+    Friend txtGroupD4 As New TextBox
+    Friend txtGroupE2 As New TextBox
+    Friend txtGroupE3 As New TextBox
+    Friend txtGroupE4 As New TextBox
+    Friend txtGroupF1 As New TextBox
+    Friend txtGroupF2 As New TextBox
+    Friend txtGroupF3 As New TextBox
+    Friend txtGroupF4 As New TextBox
+    Friend txtText5 As New TextBox
+    Friend txtText6 As New TextBox
+    Friend txtGroupG1 As New TextBox
+    Friend txtGroupG2 As New TextBox
+    Friend txtGroupG3 As New TextBox
+    Friend txtGroupG4 As New TextBox
+    Friend txtGroupH1 As New TextBox
+    Friend txtGroupH2 As New TextBox
+    Friend txtGroupH3 As New TextBox
+    Friend lblGroupI As New Label
+    Friend txtGroupI1 As New TextBox
+    Friend txtGroupJ1 As New TextBox
+    Friend txtGroupJ2 As New TextBox
+    Friend txtGroupJ3 As New TextBox
     Friend Sub AddForm2_2(ParamArray args() As Object)
     End Sub
     Friend Sub AddForm2_3(ParamArray args() As Object)

@@ -58,6 +58,7 @@ Partial Public Class frm_Form23
 
     'sending Company conditions list
     Public Sub Sendoption(ByVal FrmType As String, ByVal Form23_ID As Integer)
+        Dim sFormType As Object, iFinYear As Object, aarrUDINNew As ArrayList
         FlashHide(Me)
         ' Form type, financial year and Form23 ID are kept in form-level fields, so the dialogs
         ' opened later receive the same Form23 ID.
@@ -86,6 +87,7 @@ Partial Public Class frm_Form23
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub FillStatutoryAuditorInformation()
+        Dim dtstStatutoryAuditor As Object
         ' Auditor rows are fetched for the current GBL_FormNumber, and the data set is kept in
         ' dtstStatutoryAuditor after the method ends.
         Dim objXMLData66BLL As New XMLData66_BLL
@@ -247,6 +249,7 @@ Partial Public Class frm_Form23
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub Auditors_Report_NumGrid1_AddButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd13.Click
+        Dim blnNewInstance As Boolean
         ' Add is refused when blnAuditorsReportid is set and the grid is still empty. It is also
         ' refused when either add flag is set and the grid already holds exactly one row. In both
         ' cases focus returns to the grid.
@@ -319,6 +322,7 @@ Partial Public Class frm_Form23
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub Auditors_Report_NumGrid1_EditButtonClick()
+        Dim blnNewInstance As Boolean
         ' With no selection this does nothing and shows no message.
         If Auditors_Report_NumGrid1.SelectedItems.Count > 0 Then
             Dim frm As New frm_Form23_DetailsOfResolution
@@ -339,6 +343,7 @@ Partial Public Class frm_Form23
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub AuditorObjectionControlManupulation() Handles btnResolutionRefresh.Click
+        Dim blnAuditorObjectionYN As Boolean, blnAccountAuditEmphasisYN As Boolean
         Dim boolDirectorInformation As Boolean = False
         Dim boolBeneficiariesReturn As Boolean = False
 
@@ -411,6 +416,7 @@ Partial Public Class frm_Form23
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub Details_Of_Agreement_NumGrid1_AddButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd14.Click
+        Dim blnNewAgreementInstance As Boolean
         Dim MsgString As DialogResult
         ' A new agreement is refused while the agreement grid has no rows.
         If Details_Of_Agreement_NumGrid1.Items.Count = 0 Then
@@ -428,6 +434,7 @@ Partial Public Class frm_Form23
     End Sub
 
     Private Sub Details_Of_Agreement_NumGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Details_Of_Agreement_NumGrid1.KeyDown
+        Dim arrTableDeletedRows As ArrayList
         If e.KeyCode = System.Windows.Forms.Keys.Enter Then
             Details_Of_Agreement_NumGrid1_EditButtonClick()
         End If
@@ -464,6 +471,7 @@ Partial Public Class frm_Form23
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub Details_Of_Agreement_NumGrid1_EditButtonClick()
+        Dim blnNewAgreementInstance As Boolean
         Dim frm As New frm_Form23_DetailsOfAgreement
         blnNewAgreementInstance = False
         ' The dialog is shown only when a row is selected, and the row's stored ID and current

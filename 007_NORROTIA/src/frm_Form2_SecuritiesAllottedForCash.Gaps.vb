@@ -53,3 +53,14 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
     End Sub
     Private validateform2allotted As Object
 End Class
+Partial Class frm_Form2_SecuritiesAllottedForCash
+    ' The handler is also run directly, with no sender.
+    Private Sub lbw()
+        lbw(Nothing, EventArgs.Empty)
+    End Sub
+End Class
+Partial Class frm_Form2_SecuritiesAllottedForCash
+    ' Called by name from the process button; no piece holds its steps.
+    Private Sub ProcessData()
+    End Sub
+End Class

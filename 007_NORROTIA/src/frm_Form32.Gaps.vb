@@ -44,8 +44,10 @@ Partial Class frm_Form32
     Private REc_Successfully_Saved As System.Windows.Forms.DialogResult
     Private Sub SetGridText()
     End Sub
+    ''' <summary>Null or DBNull as empty text.</summary>
     Private Function StrNameToString(ByVal p1 As Object) As Object
-        Return Nothing
+        If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
+        Return CStr(p1)
     End Function
     Private T_Form32 As Object
     Private T_Form32_Dir As Object
@@ -88,8 +90,10 @@ Partial Class frm_Form32
     Private c_Form32_DirDtls_ID As Object
     Private c_Form32_ID As Object
     Private c_FrmType As Object
-    Private Function cmn(ByVal p1 As Object) As Object
-        Return Nothing
+    ''' <summary>A grid cell as text; an empty cell gives "".</summary>
+    Private Function cmn(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value).Trim
     End Function
     Private colFile As Object
     Private colHdr_Dirsdetails_ADCDCIC As Object

@@ -169,6 +169,7 @@ Public Class frm_Form32_NewOrUpdate
     '''Revision History
     '''1.0</remarks>
     Private Sub Update()
+        Dim GV_frmForm32 As frm_Form32
         ' The dialog is hidden while the wait form shows. It reappears only on the no-selection
         ' path.
         waitform = New frm_wait
@@ -220,6 +221,7 @@ Public Class frm_Form32_NewOrUpdate
     '''Revision History
     '''1.0</remarks>
     Private Sub new_record()
+        Dim GV_frmForm32 As frm_Form32
 
         ' Follows the same hide, wait, open and close sequence as Update, but needs no selection.
         waitform = New frm_wait

@@ -27,6 +27,7 @@ Partial Public Class frm_Form5
     ''' choice decides which later checks run at all.
     ''' </summary>
     Private Function CheckValData() As Boolean
+        Dim v2tmp As Double, v1tmp As Double, v1tmp1 As Double, v1tmp2 As Double, v1tmp3 As Double, v1tmp1Check As Double, v2tmp1Check As Double, v1 As Object, v2 As Object
 
         ' Rejects when none of the five options is checked, and runs first because almost every
         ' later branch keys off one of them. VB's And evaluates all five operands, which does no

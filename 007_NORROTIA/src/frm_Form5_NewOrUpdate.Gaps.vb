@@ -1,7 +1,6 @@
 ' Members that the pieces of frm_Form5_NewOrUpdate use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_Form5_NewOrUpdate
-    Private myForm5_2 As frm_Form5
     Private myINFORMATION_ID As Object
     Private myUserID As Object
     Private mymsgheader As Object

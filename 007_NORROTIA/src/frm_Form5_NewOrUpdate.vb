@@ -158,6 +158,7 @@ Public Class frm_Form5_NewOrUpdate
     ''' record's ID, then closes this dialog before showing the new form.
     ''' </summary>
     Private Sub New_rec()
+        Dim myForm5_2 As frm_Form5
         mysplash = New frm_wait
         Me.Hide()
         mysplash.Show()
@@ -176,6 +177,7 @@ Public Class frm_Form5_NewOrUpdate
     ''' shows an error and brings the dialog back.
     ''' </summary>
     Private Sub LoadData()
+        Dim myForm5_2 As frm_Form5
         mysplash = New frm_wait
         Me.Hide()
         mysplash.Show()

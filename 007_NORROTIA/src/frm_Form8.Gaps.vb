@@ -9,9 +9,9 @@ Partial Class frm_Form8
         Public Shared C_GlOne As Object
         Public Shared GL_BusinessDesc As Object
         Public Shared GL_CodeID As Object
-        Public Shared [True] As Object
+        Public Const [True] As Boolean = True
         Public Shared C_GlEmptStr As Object
-        Public Shared [False] As Object
+        Public Const [False] As Boolean = False
         Public Shared C_Gl_ZamanFun As Object
         Public Shared C_Gl_BeMoj As Object
         Public Shared C_Gl_Moafeq As Object
@@ -81,8 +81,8 @@ Partial Class frm_Form8
     End Class
     Friend ds_Designation As Object
     Friend txb_FundCrType_Val As Object
-    Friend rdo_FundCrDesition_One As Object
-    Friend cmb_FundCrObject As Object
+    Friend rdo_FundCrDesition_One As New RadioButton
+    Friend cmb_FundCrObject As New WebControl.WebCombo
     Friend obj_XmlStructureMas As W23ACBLL.XmlStructureMas_BLL
     Friend ds_Form18District As Object
     Friend gn_CurrentRow As Object
@@ -96,10 +96,10 @@ Partial Class frm_Form8
         End Function
     End Class
     Friend txb_Name7And5_Detail As Object
-    Friend CmbName7And5_Detail As Object
+    Friend CmbName7And5_Detail As New WebControl.WebCombo
     Friend Sub DeleteGridDetailNew(ParamArray args() As Object)
     End Sub
-    Friend btn_Name7And21_Insert As Object
+    Friend btn_Name7And21_Insert As New Button
     Friend PRECISER As Object
     Friend Sub dhc(ParamArray args() As Object)
     End Sub
@@ -286,4 +286,11 @@ Partial Class frm_Form8
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend GMsgCap As Object
+End Class
+
+Partial Class frm_Form8
+    ' dgz called from code (after aapm passed): the same as the button's click.
+    Private Sub dgz()
+        dgz(Nothing, EventArgs.Empty)
+    End Sub
 End Class

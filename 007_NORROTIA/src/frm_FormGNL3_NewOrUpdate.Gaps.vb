@@ -25,7 +25,7 @@ Partial Class frm_FormGNL3_NewOrUpdate
             Return M_APP_NAME
         End Get
     End Property
-    Friend STR_Arial As Object
+    Friend Const STR_Arial As String = "Arial"
     Friend Const STR_CONFIRM_DELETE_FISCAL_YEAR As String = ""
     Friend Const STR_FISCALYEAR_CAN_NOT_DELETE As String = ""
     Friend Const STR_FISCALYEAR_DELETE_SUCCESSFULLY As String = ""

@@ -25,11 +25,15 @@ Partial Class frm_FormMBP1
     Private TABLE_PLACE As Object
     Private TABLE_STATE_NAME As Object
     Friend NotInheritable Class UtilsStrings
+        ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function NullToValue(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            Return args(0)
         End Function
+        ''' <summary>Null or DBNull as empty text.</summary>
         Public Shared Function NullToString(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
         Public Shared Function SetFormDefaults(ParamArray args() As Object) As Object
             Return Nothing

@@ -142,6 +142,7 @@ Public Class frm_FormMBP1_NewOrUpdate
     ''' window again, otherwise it hands off to a new frm_FormMBP1 and closes itself.
     ''' </summary>
     Private Sub update_()
+        Dim f1 As frm_FormMBP1
         waitobj = New frm_wait
         Me.Hide()
         waitobj.Show()
@@ -169,6 +170,7 @@ Public Class frm_FormMBP1_NewOrUpdate
         End If
     End Sub
     Private Sub new_()
+        Dim f1 As frm_FormMBP1
         waitobj = New frm_wait
         Me.Hide()
         waitobj.Show()

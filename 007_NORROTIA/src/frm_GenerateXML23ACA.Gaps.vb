@@ -18,7 +18,12 @@ Partial Class frm_GenerateXML23ACA
         Public Const Key As String = ""
         Public Const MsgTitle As String = ""
     End Class
+    ' The main window that child screens open in.
     Friend NotInheritable Class W23ACMain
-        Public Const newMain As String = ""
+        Public Shared ReadOnly Property newMain As Form
+            Get
+                Return gg_MdiMain
+            End Get
+        End Property
     End Class
 End Class

@@ -1054,28 +1054,28 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.datagrid_groupboard)
         Me.datagrid_Audreport = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.datagrid_Audreport)
-        Me.ColReportTag = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColReportTag)
-        Me.ColFootnoteName = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColFootnoteName)
-        Me.ColFootReference = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColFootReference)
-        Me.ColID = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColID)
-        Me.ColRepTagId1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColRepTagId1)
-        Me.ColFootnoteName0 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColFootnoteName0)
-        Me.ColReportTag1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColReportTag1)
-        Me.ColID1 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColID1)
-        Me.ColHeaderTag = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColHeaderTag)
-        Me.ColHeadTagId = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColHeadTagId)
-        Me.ColHeadingDesc = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColHeadingDesc)
+        Me.ColReportTag = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColReportTag)
+        Me.ColFootnoteName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColFootnoteName)
+        Me.ColFootReference = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColFootReference)
+        Me.ColID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColID)
+        Me.ColRepTagId1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColRepTagId1)
+        Me.ColFootnoteName0 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColFootnoteName0)
+        Me.ColReportTag1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColReportTag1)
+        Me.ColID1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColID1)
+        Me.ColHeaderTag = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColHeaderTag)
+        Me.ColHeadTagId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColHeadTagId)
+        Me.ColHeadingDesc = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidAuditRpt.Columns.Add(Me.ColHeadingDesc)
         Me.TxtValue1 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TxtValue1)
         Me.TxtValue2 = New WebControl.WebTextBox()
@@ -1088,14 +1088,14 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.TxtDetail2)
         Me.CmbDetail = New WebControl.WebTextBox()
         Me.Controls.Add(Me.CmbDetail)
-        Me.ColCheck = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColCheck)
-        Me.ColValue = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColValue)
-        Me.ColRepText = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColRepText)
-        Me.ColRepTagId = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ColRepTagId)
+        Me.ColCheck = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.GidReportData.Columns.Add(Me.ColCheck)
+        Me.ColValue = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidReportData.Columns.Add(Me.ColValue)
+        Me.ColRepText = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidReportData.Columns.Add(Me.ColRepText)
+        Me.ColRepTagId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.GidBoradrpt.Columns.Add(Me.ColRepTagId)
         Me.tbContainerReport = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tbContainerReport)
         Me.DataGridView1 = New GenericDataGridView.GenericDataGridView()
@@ -1144,8 +1144,7 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.rd_print_word)
         Me.chk_signrequired = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.chk_signrequired)
-        Me.mnu_Amendmenthistory = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.mnu_Amendmenthistory)
+        Me.mnu_Amendmenthistory = New System.Windows.Forms.ContextMenuStrip()
         Me.chk_Reference = New System.Windows.Forms.CheckBox()
         Me.Controls.Add(Me.chk_Reference)
         Me.chk_Option = New System.Windows.Forms.CheckBox()
@@ -1330,27 +1329,27 @@ Partial Class frm_GenerateXmlNew
         Me.Controls.Add(Me.combo_natureduns_name)
         Me.ResumeLayout(False)
     End Sub
-    Friend WithEvents ColReportTag As WebControl.WebTextBox
-    Friend WithEvents ColFootnoteName As WebControl.WebTextBox
-    Friend WithEvents ColFootReference As WebControl.WebTextBox
-    Friend WithEvents ColID As WebControl.WebTextBox
-    Friend WithEvents ColRepTagId1 As WebControl.WebTextBox
-    Friend WithEvents ColFootnoteName0 As WebControl.WebTextBox
-    Friend WithEvents ColReportTag1 As WebControl.WebTextBox
-    Friend WithEvents ColID1 As WebControl.WebTextBox
-    Friend WithEvents ColHeaderTag As WebControl.WebTextBox
-    Friend WithEvents ColHeadTagId As WebControl.WebTextBox
-    Friend WithEvents ColHeadingDesc As WebControl.WebTextBox
+    Friend WithEvents ColReportTag As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColFootnoteName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColFootReference As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColRepTagId1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColFootnoteName0 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColReportTag1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColID1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColHeaderTag As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColHeadTagId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColHeadingDesc As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TxtValue1 As WebControl.WebTextBox
     Friend WithEvents TxtValue2 As WebControl.WebTextBox
     Friend WithEvents GrpDetails As System.Windows.Forms.GroupBox
     Friend WithEvents TxtDetail1 As WebControl.WebTextBox
     Friend WithEvents TxtDetail2 As WebControl.WebTextBox
     Friend WithEvents CmbDetail As WebControl.WebTextBox
-    Friend WithEvents ColCheck As WebControl.WebTextBox
-    Friend WithEvents ColValue As WebControl.WebTextBox
-    Friend WithEvents ColRepText As WebControl.WebTextBox
-    Friend WithEvents ColRepTagId As WebControl.WebTextBox
+    Friend WithEvents ColCheck As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ColValue As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColRepText As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColRepTagId As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents tbContainerReport As System.Windows.Forms.TabControl
     Friend WithEvents DataGridView1 As GenericDataGridView.GenericDataGridView
     Friend WithEvents CboType As WebControl.WebCombo
@@ -1375,7 +1374,7 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents chk_Declaration As System.Windows.Forms.CheckBox
     Friend WithEvents rd_print_word As System.Windows.Forms.RadioButton
     Friend WithEvents chk_signrequired As System.Windows.Forms.CheckBox
-    Friend WithEvents mnu_Amendmenthistory As WebControl.WebTextBox
+    Friend WithEvents mnu_Amendmenthistory As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents chk_Reference As System.Windows.Forms.CheckBox
     Friend WithEvents chk_Option As System.Windows.Forms.CheckBox
     Friend WithEvents txt_Value1 As WebControl.WebTextBox

@@ -40,6 +40,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Private Sub LoadCompanyData()
+        Dim objXLsDesg As W23ACBLL.DesignationMaster
         Dim objCom As W23ACBLL.CompanyMaster, objComData As Object
         objCom = New W23ACBLL.CompanyMaster
         objComData = objCom.GetCompanydata(Srch.Cin)
@@ -157,6 +158,7 @@ Partial Public Class frm_GenerateXmlNew
 
 #Region "LOAD MasterData"
     Public Sub loadauditor()
+        Dim objXMLNew As W23ACBLL.XMLdata_BLL
         Dim objXMLAuditordt As Object
         objXMLNew = New W23ACBLL.XMLdata_BLL
         objXMLAuditordt = objXMLNew.GetDataauditor(Srch.Cin)
@@ -167,6 +169,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' FillGridBAlSheetPrev.
     ''' </summary>
     Public Sub LoadMasterData()
+        Dim objXLsDesg As W23ACBLL.DesignationMaster, objXMLNew As W23ACBLL.XMLdata_BLL
         Dim ObjXLsDesgdt As Object
 
         objXMLNew = New W23ACBLL.XMLdata_BLL
@@ -192,6 +195,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Private Sub LoadPrevformData()
+        Dim objGenInfo As W23ACBLL.GeneralInfo_BLL
         Dim ObjGenInfld_Prev As Object
         objGenInfo = New W23ACBLL.GeneralInfo_BLL
         ' The previous period is looked up with frmid minus one; the signing data for that key
@@ -209,6 +213,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Public Sub LoadformData()
+        Dim objGenInfo As W23ACBLL.GeneralInfo_BLL
         Dim ObjGenInfld_Bs_Brd As Object, ObjGenInfldsign As Object
         objGenInfo = New W23ACBLL.GeneralInfo_BLL
         ' The current-period data goes into ObjGenInfld_Bs_Brd and ObjGenInfldsign; the grid fills

@@ -61,7 +61,7 @@ Partial Public Class frm_GenerateXmlNew
         frmWait.Show()
         ' Lets the wait window paint before the long run of helper calls blocks the UI thread.
         Application.DoEvents()
-        objGeneralInfoBLL = New GeneralInfo_BLL
+        objGeneralInfoBLL = New W23ACBLL.GeneralInfo_BLL
         ' Passed to Insert; on failure, its DatabaseError text is what the user sees.
         objException = BrasatiaException.BrasatiaException.getNewObject
         '*************************************************************************************

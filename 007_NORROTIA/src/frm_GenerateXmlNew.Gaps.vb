@@ -71,7 +71,15 @@ Partial Class frm_GenerateXmlNew
     End Function
     Private Sub LoadComboItem(ByVal p1 As Object, ByVal p2 As Object)
     End Sub
-    Private Sub LoadComboValue(ByVal p1 As Object, ByVal p2 As Object)
+    ''' <summary>Shows a combo's stored value the way ShowDataText does for a text box.</summary>
+    Private Sub LoadComboValue(ByVal lbl As Label, ByVal cbo As ComboBox)
+        If dsList IsNot Nothing AndAlso dsList.Tables(obj.str.TABLECODE) IsNot Nothing Then
+            Dim selRow() As DataRow = dsList.Tables(obj.str.TABLECODE).Select(obj.str.FIELD_FOR_CRITERIA & lbl.Tag & obj.str.SELECT_DATAROW_CRITERIA)
+            If selRow.Length > obj.int.ZERO Then
+                cbo.Text = CStr(selRow(obj.int.ZERO).Item(obj.str.FIELD_DEDAULTVALUE)).Trim
+                cbo.Tag = obj.int.ZERO
+            End If
+        End If
     End Sub
     Private Sub LoadCombo_SecPan()
     End Sub
@@ -345,11 +353,8 @@ Partial Class frm_GenerateXmlNew
             Public Const COLUMN_NUMBER As String = ""
         End Class
     End Class
-    Private objGenInfo As W23ACBLL.GeneralInfo_BLL
-    Private objXLsDesg As W23ACBLL.DesignationMaster
     Private objXLsNewdtblst As Object
     Private objXMLLsNewdt As Object
-    Private objXMLNew As W23ACBLL.XMLdata_BLL
     Private parVal As Object
     Private rdoInfo29a As Object
     Private rdoInfo29b As Object
@@ -400,4 +405,28 @@ Partial Class frm_GenerateXmlNew
 End Class
 Partial Class frm_GenerateXmlNew
     Private Delegate Sub InvokeDelegate()
+End Class
+Partial Class frm_GenerateXmlNew
+    Private Sub ApplyElement(ByVal lblElement As System.Windows.Forms.Label, ByVal cbo As System.Windows.Forms.ComboBox)
+        LoadComboValue(lblElement, cbo)
+    End Sub
+    ''' <summary>Combo items are saved by their text, the same steps as a text item.</summary>
+    Private Sub SaveElement(ByVal lblElement As System.Windows.Forms.Label, ByVal cbo As System.Windows.Forms.ComboBox)
+        objGeneralInfoBLL.Data_GeneralInfo.ID = CheckNullValue(cbo.Tag, DIEU_KIEN_ID)
+        objGeneralInfoBLL.Data_GeneralInfo.Data = cbo.Text
+        objGeneralInfoBLL.Data_GeneralInfo.Fyear = intFyear
+        objGeneralInfoBLL.Data_GeneralInfo.Elementname = lblElement.Tag
+        objGeneralInfoBLL.Data_GeneralInfo.FlagC1 = strFlagC1
+        objGeneralInfoBLL.AddGeneralInfo()
+    End Sub
+    ''' <summary>An optional combo item is sent only when an item is chosen.</summary>
+    Private Sub SaveOptionalElement(ByVal lblElement As System.Windows.Forms.Label, ByVal cbo As System.Windows.Forms.ComboBox)
+        If cbo.SelectedIndex >= 0 Then SaveElement(lblElement, cbo)
+    End Sub
+End Class
+Partial Class frm_GenerateXmlNew
+    ''' <summary>The combo text of a stored date: day, month name and year.</summary>
+    Private Function GetNameMonth(ByVal numMonth As String, ByVal numDate As String, ByVal numYear As String) As String
+        Return (numDate & " " & GetNameMonth(numMonth) & " " & numYear).Trim
+    End Function
 End Class

@@ -165,11 +165,8 @@ Partial Class frm_MGT7_NewOrUpdate
         Me.GradientPanel1.ResumeLayout(False)
         Me.GradientPanel1.PerformLayout()
         Me.lvt = New System.Windows.Forms.ListViewItem()
-        Me.Controls.Add(Me.lvt)
         Me.lvs = New System.Windows.Forms.ListViewItem.ListViewSubItem()
-        Me.Controls.Add(Me.lvs)
         Me.lvt = New System.Windows.Forms.ListViewItem()
-        Me.Controls.Add(Me.lvt)
         Me.ResumeLayout(False)
 
     End Sub

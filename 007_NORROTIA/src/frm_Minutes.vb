@@ -150,6 +150,7 @@ Public Class frm_Minutes
 #Region "Control Event"
 
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
+        Dim vss As frm_PanelleftMinut, vso As frm_Panelmain
         ' Isvalid shows its own message, so this handler just stops on failure.
         If Isvalid() = False Then Exit Sub
         Dim ds_templatenode As DataSet
@@ -336,6 +337,7 @@ Public Class frm_Minutes
     ''' btn_Save_Click, using the id in sub-item 3 (a null gives 0).
     ''' </summary>
     Private Sub btn_RevisionInster_Click()
+        Dim vss As frm_PanelleftMinut, vso As frm_Panelmain
         If Me.lvw_templist.SelectedItems.Count > 0 Then
             Me._frm_Wait = New frm_wait
             Me._frm_Wait.Show()

@@ -67,6 +67,7 @@ Public Class frm_NewOrUpdate
     ''' a row.
     ''' </summary>
     Private Sub _UpdateData()
+        Dim _f17_frm As frm_Form17
         _frm_wait = New frm_wait
         Me.Hide()
         _frm_wait.Show()
@@ -92,6 +93,7 @@ Public Class frm_NewOrUpdate
 
     End Sub
     Private Sub _NewData()
+        Dim _f17_frm As frm_Form17
         _frm_wait = New frm_wait
         Me.Hide()
         _frm_wait.Show()

@@ -1496,6 +1496,7 @@ Public Class frm_PanelleftBM
     ''' is created when the variable is Nothing or disposed; a live form is left as it is.
     ''' </summary>
     Private Sub frm_PanelleftADDRESS_FormClosing1(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim Doc_frm_BoardMeeting As frm_BoardMeeting, Doc_frm_ExtractMinutBM As frm_ExtractMinutBM
         Try
             If Not dock_main.DockPanel1.DocumentStyle = WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow Then
                 dock_main.DockPanel1.DocumentStyle = WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow

@@ -3,7 +3,7 @@
 Partial Class frm_Runtimeform
     Private AddForm_X As Object
     Private AddForm_Y As Object
-    Private Constr_Qualifier As Object
+    Private Constr_Qualifier As String = ""
     Private Function Get_Bokmartkname(ByVal p1 As Object) As Object
         Return Nothing
     End Function

@@ -1,11 +1,13 @@
 ' Members that the pieces of frm_ShareAllotment use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_ShareAllotment
+    ''' <summary>The text HTML-encoded.</summary>
     Private Function AntiXss(ByVal p1 As Object, ByVal p2 As Object) As Object
-        Return Nothing
+        Return System.Net.WebUtility.HtmlEncode(CStr(If(p1, "")))
     End Function
+    ''' <summary>The text HTML-encoded.</summary>
     Private Function AntiXssText(ByVal p1 As Object) As Object
-        Return Nothing
+        Return System.Net.WebUtility.HtmlEncode(CStr(If(p1, "")))
     End Function
     Private FLOAT_TYPE_0 As Object
     Private Function GetMessageText(ByVal p1 As Object) As Object

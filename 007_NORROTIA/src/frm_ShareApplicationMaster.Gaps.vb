@@ -99,13 +99,13 @@ Partial Class frm_ShareApplicationMaster
     Friend ACTION_CLOSE As Object
     Friend Sub CmpName_Show_For_Company_Detail(ParamArray args() As Object)
     End Sub
-    Friend cmb_CompanyCategory As Object
+    Friend cmb_CompanyCategory As New WebControl.WebCombo
     Friend Sub fill_cmb_CompanyCategory(ParamArray args() As Object)
     End Sub
     Friend Function Cache(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend cmb_CmpListQut As Object
+    Friend cmb_CmpListQut As New WebControl.WebCombo
     Friend Sub fill_cmb_CmpListQut(ParamArray args() As Object)
     End Sub
     Friend Sub FillDirector_of_Father(ParamArray args() As Object)

@@ -131,6 +131,7 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
     ''' "Update". With no selection, the wait form is disposed and this form is shown again.
     ''' </summary>
     Private Sub UpdateRecords()
+        Dim ShareAppliMaster As frm_ShareApplicationMaster
 
         objForm = New frm_wait()
         Me.Hide()
@@ -161,6 +162,7 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
     ''' Opens the editor with id 0, so no existing record is selected.
     ''' </summary>
     Private Sub btn_closeClick()
+        Dim ShareAppliMaster As frm_ShareApplicationMaster
         objForm = New frm_wait()
         Me.Hide()
         objForm.Show()

@@ -124,6 +124,7 @@ Partial Public Class frm_ShareCapital
     End Sub
 
     Private Sub LoadShareCapital()
+        Dim shareCapitalBll As ShareCapitaldetail_BLL, dsShareCapital As DataSet
 
         ' A new BLL object is made for each load, and its reference is dropped right after
         ' GetData.

@@ -159,7 +159,7 @@ Partial Public Class frm_SharePaymentDetail
                     ClearAllControls()
                     sharealotobject = Nothing
                     DisableTextBox()
-                Case enmAction.Close
+                Case clsMbp1Shareholder.enmAction.Close
                     Me.Close()
             End Select
         Catch ex As Exception

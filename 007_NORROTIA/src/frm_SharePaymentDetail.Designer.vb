@@ -1096,18 +1096,12 @@ Partial Class frm_SharePaymentDetail
         Me.Controls.Add(Me.txtPrice)
         Me.txtPremium = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtPremium)
-        Me.grdAdvance_sharemonthly = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_sharemonthly)
-        Me.grdAdvance_othershare = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_othershare)
-        Me.grdAdvance_Loan_Interest = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_Loan_Interest)
-        Me.grdAdvance_Life_Insurance = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_Life_Insurance)
-        Me.grdAdvance_Other_Insurance = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_Other_Insurance)
-        Me.grdAdvance_Total = New System.Windows.Forms.DataGridView()
-        Me.Controls.Add(Me.grdAdvance_Total)
+        Me.grdAdvance_sharemonthly = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.grdAdvance_othershare = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.grdAdvance_Loan_Interest = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.grdAdvance_Life_Insurance = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.grdAdvance_Other_Insurance = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.grdAdvance_Total = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.enmAction = New AxDSOFramer.AxFramerControl()
         Me.Controls.Add(Me.enmAction)
         Me.R11Xxvn = New WebControl.WebCheckBox()
@@ -1221,12 +1215,12 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents dtpOtherAllotedDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtPrice As WebControl.WebTextBox
     Friend WithEvents txtPremium As WebControl.WebTextBox
-    Friend WithEvents grdAdvance_sharemonthly As System.Windows.Forms.DataGridView
-    Friend WithEvents grdAdvance_othershare As System.Windows.Forms.DataGridView
-    Friend WithEvents grdAdvance_Loan_Interest As System.Windows.Forms.DataGridView
-    Friend WithEvents grdAdvance_Life_Insurance As System.Windows.Forms.DataGridView
-    Friend WithEvents grdAdvance_Other_Insurance As System.Windows.Forms.DataGridView
-    Friend WithEvents grdAdvance_Total As System.Windows.Forms.DataGridView
+    Friend WithEvents grdAdvance_sharemonthly As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdAdvance_othershare As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdAdvance_Loan_Interest As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdAdvance_Life_Insurance As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdAdvance_Other_Insurance As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdAdvance_Total As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents enmAction As AxDSOFramer.AxFramerControl
     Friend WithEvents R11Xxvn As WebControl.WebCheckBox
     Friend WithEvents R11Fxvn As WebControl.WebCheckBox

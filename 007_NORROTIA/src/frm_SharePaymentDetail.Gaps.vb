@@ -82,19 +82,25 @@ Partial Class frm_SharePaymentDetail
         Public Const trueValue As String = ""
     End Class
     Friend NotInheritable Class clsMbp1Shareholder
-        Public Shared enmAction As Object
+        Public Enum enmAction
+            Add
+            Update
+            Delete
+            Save
+            Cancel
+            Close
+            ReturnRecord
+        End Enum
     End Class
     Friend Sub Cmb_Load()
     End Sub
-    Friend Function ConvertNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+    Friend Function ConvertNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
     Friend Sub dgv_SetHeadding()
     End Sub
-    Friend Function dicTrustAmount(ByVal arg1 As Object) As String
-        Return ""
-    End Function
+    Friend dicTrustAmount As New Dictionary(Of Integer, Object)
     Friend Sub DisableLabel()
     End Sub
     Friend Sub DisableTextBox()
@@ -137,27 +143,13 @@ Partial Class frm_SharePaymentDetail
         Return Nothing
     End Function
     Friend GlobalSchemaName As Object
-    Friend NotInheritable Class grdPayment_AdvanceTotal
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_Amount
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_DateDiff
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_DayDif
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_Pay
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_Rate
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class grdPayment_Receive
-        Public Const Index As String = ""
-    End Class
+    Friend WithEvents grdPayment_AdvanceTotal As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_Amount As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_DateDiff As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_DayDif As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_Pay As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_Rate As New DataGridViewTextBoxColumn
+    Friend WithEvents grdPayment_Receive As New DataGridViewTextBoxColumn
     Friend Sub Load_AllotmentDetail(ByVal arg1 As Object)
     End Sub
     Friend Sub Load_PaymentDetail(ByVal arg1 As Object)
@@ -173,42 +165,18 @@ Partial Class frm_SharePaymentDetail
     End Function
     Friend Const New_Fixed_TotalDueAmount As String = ""
     Friend New_Pay_Total As Object
-    Friend NotInheritable Class NextPayment_dgvcbCheck
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAllotmentLot
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountPaid
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountPay
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountReadyPay
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountShare1
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountShare2
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtAmountShare3
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtNum_Approved
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtNum_Payable
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtNum_Schedule
-        Public Const Index As String = ""
-    End Class
-    Friend NotInheritable Class NextPayment_dgvtxtSumAmountPayable
-        Public Const Index As String = ""
-    End Class
+    Friend WithEvents NextPayment_dgvcbCheck As New DataGridViewCheckBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAllotmentLot As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountPaid As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountPay As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountReadyPay As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountShare1 As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountShare2 As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtAmountShare3 As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtNum_Approved As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtNum_Payable As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtNum_Schedule As New DataGridViewTextBoxColumn
+    Friend WithEvents NextPayment_dgvtxtSumAmountPayable As New DataGridViewTextBoxColumn
     Friend Sub OptTransactionMode()
     End Sub
     Friend PAY_AllotmentId As Object

@@ -810,11 +810,11 @@ Public Class frm_Splash
     Private Function CheckDemoNWS() As Boolean
         If System.IO.File.Exists(Application.StartupPath & "\CenDataSP.xml") Then
             Try
-                Dim xmlDoc As New Xml.XmlDataDocument
+                Dim xmlDoc As New System.Xml.XmlDataDocument
                 xmlDoc.XmlResolver = Nothing
                 xmlDoc.LoadXml(GENRSA_SingleDB.XMLDecrypt(Application.StartupPath & "\CenDataSP.xml", "SP3-DemoP"))
-                Dim xmlNodeList As Xml.XmlNodeList = xmlDoc.SelectNodes("STSP3/CDID")
-                For Each xmlNode As Xml.XmlNode In xmlNodeList
+                Dim xmlNodeList As System.Xml.XmlNodeList = xmlDoc.SelectNodes("STSP3/CDID")
+                For Each xmlNode As System.Xml.XmlNode In xmlNodeList
                     If gg_CDKey.Trim.ToUpper = xmlNode.InnerText.Trim.ToUpper Then
                         Return True
                     End If
@@ -828,12 +828,12 @@ Public Class frm_Splash
     End Function
 
     Private Function CheckDemoWS() As Boolean
-        Dim xmlDoc As New Xml.XmlDataDocument
+        Dim xmlDoc As New System.Xml.XmlDataDocument
         If GENRSA_SingleDB.IsConFileExist = False Then
             Return True
         End If
-        Dim xmlNodeList As Xml.XmlNodeList
-        Dim xmlNode As Xml.XmlNode
+        Dim xmlNodeList As System.Xml.XmlNodeList
+        Dim xmlNode As System.Xml.XmlNode
         Dim conFileContent As Double = CheckConFileWS()
         If conFileContent >= 2 Then
             Return False
@@ -862,7 +862,7 @@ Public Class frm_Splash
     End Function
 
     Private Function CheckConFileWS() As Double
-        Dim wbclient As New Net.WebClient
+        Dim wbclient As New System.Net.WebClient
         Dim attCounter As Double
         Dim blnErrComplet As Boolean = False
         attCounter = 0.0
@@ -896,7 +896,7 @@ Public Class frm_Splash
                 Else
                     blnErrComplet = True
                 End If
-                Dim xmlDoc As New Xml.XmlDocument
+                Dim xmlDoc As New System.Xml.XmlDocument
                 xmlDoc.XmlResolver = Nothing
                 Try
                     xmlDoc.LoadXml(GENRSA_SingleDB.XMLDecrypt(Application.StartupPath & "\CenDataSP.xml", "SP3-DemoP"))

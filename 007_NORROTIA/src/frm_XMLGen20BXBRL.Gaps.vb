@@ -4,12 +4,19 @@ Partial Class frm_XMLGen20B
     End Sub
     Friend Sub Store_Option(ParamArray args() As Object)
     End Sub
-    Friend Function CvNum(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function CvNum(ParamArray args() As Object) As Double
+        ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
+        ' an amount in brackets is negative.
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
+        Dim s As String = CStr(args(0)).Replace(",", "").Trim
+        If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
+        Return Val(s)
     End Function
     Friend strfinyear As Object
-    Friend Function CvStr(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    Friend Function CvStr(ParamArray args() As Object) As String
+        ' Text of a value: Nothing and DBNull give "".
+        If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+        Return CStr(args(0))
     End Function
     Friend Function fnRevConvertAliasNameTo_IsinSeries(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)

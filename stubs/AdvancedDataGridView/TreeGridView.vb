@@ -291,6 +291,24 @@ Namespace AdvancedDataGridView
         Public Property DataColumnsTable() As DataTable
         Public Property DataConnection() As IDbConnection
 
+        ''' <summary>The cell the user is on.</summary>
+        Public ReadOnly Property ActiveCell() As DataGridViewCell
+            Get
+                Return Me.CurrentCell
+            End Get
+        End Property
+
+        ''' <summary>The node's place in the tree: its index among its parent's nodes, from the top down, joined by dots ("0.2.1").</summary>
+        Public Function FullIndexPath(ByVal node As TreeGridNode) As String
+            Dim parts As New List(Of String)
+            Dim n As TreeGridNode = node
+            While n IsNot Nothing AndAlso n.m_Parent IsNot Nothing
+                parts.Insert(0, n.m_Parent.Nodes.IndexOf(n).ToString())
+                n = n.m_Parent
+            End While
+            Return String.Join(".", parts)
+        End Function
+
         ''' <summary>The node a grid row stands for (Nothing for a row that is no node).</summary>
         Public Function GetNodeForRow(ByVal row As DataGridViewRow) As TreeGridNode
             Return TryCast(row, TreeGridNode)

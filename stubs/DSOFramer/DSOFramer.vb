@@ -24,6 +24,9 @@ Namespace DSOFramer
         dsoActivateNever = 4
         docActivateWindowLess = 8
         dsoAllowActivation = 16
+        dsoNoClientAction = 32
+        dsoBlockActivatePolicy = 64
+        dsoEmbedded = 128
     End Enum
 
 End Namespace

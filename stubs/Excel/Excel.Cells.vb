@@ -233,6 +233,9 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>0: cells; 1: a list of rows; 2: a list of columns (what Count and Item go by).</summary>
         Private _mode As Integer
 
+        ''' <summary>The number format the caller asks for ("@" for text); kept on the range, not written to the file.</summary>
+        Public Property NumberFormat As Object
+
         Private Function [With](mode As Integer) As Range
             Dim r As New Range(sheet, row1, col1, row2, col2)
             r._mode = mode

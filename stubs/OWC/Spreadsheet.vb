@@ -154,6 +154,9 @@ Namespace Microsoft.Office.Interop.Owc11
             Me.Sheet = sheet : Me.R1 = r1 : Me.C1 = c1 : Me.R2 = r2 : Me.C2 = c2 : Me.Mode = mode
         End Sub
 
+        ''' <summary>The number format the caller asks for ("@" for text); kept on the range only.</summary>
+        Public Property NumberFormat As Object
+
         Public ReadOnly Property Row As Integer
             Get
                 Return R1

@@ -48,7 +48,7 @@ Namespace Global.A
         End Function
     End Module
 
-    Friend Module dv
+    Partial Friend Module dv
         Friend Function vpb(ByVal n As Integer) As String
             Return ""
         End Function
@@ -78,7 +78,7 @@ Namespace Global.A
         End Function
     End Module
 
-    Friend Module fd
+    Partial Friend Module fd
         Friend ReadOnly vxf As Integer = 0
         Friend ReadOnly wam As Integer = 0
         Friend ReadOnly wat As Integer = 0

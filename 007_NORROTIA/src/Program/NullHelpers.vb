@@ -33,16 +33,16 @@ Public Module NullHelpers
         Return NullToString(value)
     End Function
 
-    Public Function FixDBNull(ByVal value As Object) As String
-        Return NullToString(value)
+    Public Function FixDBNull(ByVal value As Object, Optional ByVal defaultValue As String = "") As String
+        Return NullToString(value, defaultValue)
     End Function
 
     Public Function CheckNullString(ByVal value As Object) As String
         Return NullToString(value)
     End Function
 
-    Public Function CStrEx(ByVal value As Object) As String
-        Return NullToString(value)
+    Public Function CStrEx(ByVal value As Object, Optional ByVal defaultValue As String = "") As String
+        Return NullToString(value, defaultValue)
     End Function
 
     Public Function NNS(ByVal value As Object) As String

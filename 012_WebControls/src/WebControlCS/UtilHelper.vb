@@ -100,6 +100,11 @@ Namespace WebControlCS
             Return d.Value.Year * 10000L + d.Value.Month * 100L + d.Value.Day
         End Function
 
+        ''' <summary>yyyyMMdd of the year, month and day given.</summary>
+        Public Shared Function DateToNumber(ByVal year As Integer, ByVal month As Integer, ByVal day As Integer) As Long
+            Return DateToNumber(New Date(year, month, day))
+        End Function
+
         ''' <summary>yyyyMMddHHmmss of the date and time.</summary>
         Public Shared Function DateTimeToNumber(ByVal value As Object) As Long
             Dim d As Date? = ToDateOrNothing(value)

@@ -21,6 +21,11 @@ Namespace Brasatia
         Public Function GetItemDesc(ByVal itemId As Integer) As String
             Return ""
         End Function
+
+        ''' <summary>Leaves the combo with no item chosen.</summary>
+        Public Sub ResetWebCombo(ByVal combo As Object)
+            combo.SelectedIndex = -1
+        End Sub
     End Module
 
 End Namespace

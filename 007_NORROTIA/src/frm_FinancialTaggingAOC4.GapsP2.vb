@@ -312,4 +312,45 @@ Partial Public Class frm_FinancialTaggingAOC4
         Next
         Return sb.ToString
     End Function
+    Private NotInheritable Class clsSpreadSheetSchedulesBLL
+        Friend NotInheritable Class EnumSpreadSheetScheduleName
+            Friend Const [Annexuredetails] As String = ""
+        End Class
+    End Class
+    Private NotInheritable Class cls_Nt_PrsItems
+        Friend Const [DatasetID] As String = ""
+        Friend Const [MaxDatasetID] As String = ""
+        Friend Const [PreitemID] As String = ""
+    End Class
+    Private NotInheritable Class cls_Nt_AheadOfBalanceSheet_NoteAnchor
+        Friend Const [AHERE_Code] As String = ""
+        Friend Const [Amount] As String = ""
+    End Class
+    Private NotInheritable Class cls_Nt_FinancialTag
+        Friend Const [Account_Code] As String = ""
+        Friend Const [DatasetID] As String = ""
+        Friend Const [LabelAmount] As String = ""
+        Friend Const [LabelValue] As String = ""
+    End Class
+    Private NotInheritable Class ColumnFinstTagging
+        Friend Const [Element] As String = ""
+        Friend Const [ElementID] As String = ""
+        Friend Const [values] As String = ""
+    End Class
+    Private NotInheritable Class CommonMessages
+        Friend Const [Only_Numbbers_Allowed] As String = ""
+    End Class
+    Private NotInheritable Class cls_Nt_Account
+        Friend Const [Description] As String = ""
+    End Class
+    Private NotInheritable Class Status
+        Friend Const [RunningText] As Integer = 0
+    End Class
+    Private NotInheritable Class TreeNodeType
+        Friend Const [Parent] As Integer = 0
+        Friend Const [Root] As Integer = 0
+    End Class
+    Private NotInheritable Class enumReportingFS
+        Friend Const [SS] As Integer = 0
+    End Class
 End Class

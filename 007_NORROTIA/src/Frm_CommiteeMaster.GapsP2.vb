@@ -1,0 +1,13 @@
+' Members that Frm_CommiteeMaster uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class Frm_CommiteeMaster
+    Private Const PRO_ID As String = ""
+    Private Const EDITBUTTON As String = ""
+    Private Const UPDATEBUTTON As String = ""
+    Private Const RECORD_UPDATE As String = ""
+    Private Const PBS_MSGHDR As String = ""
+    Private Const DEFAULT_VAL As Integer = 0
+    Private Const FY_ID As String = ""
+    Private Const COMM_TABLE As String = ""
+End Class

@@ -1,0 +1,78 @@
+' Members that cls_Generatexml_Form20B uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class cls_Generatexml_Form20B
+    Private Const col_FORM20B_xWtHeadType As String = ""
+    Private Const tWebGrid As String = ""
+    Private Const col_FORM20B_xID As String = ""
+    Private Const col_FORM20B_xRowAttribute As String = ""
+    Private Const col_FORM20B_wRowAttribute As String = ""
+    Private Const tNormal As String = ""
+    Private Const Int_Switch As String = ""
+    Private Const col_FORM20B_XmlDataType As String = ""
+    Private Const col_FORM20B_xValue As String = ""
+    Private Const col_FORM20B_DataType As String = ""
+    Private Const col_FORM20B_Precision As String = ""
+    Private Const col_FORM20B_xTable As String = ""
+    Private Const col_FORM20B_Seq As String = ""
+    Private Const Int_Decimal As String = ""
+    Private Const col_FORM20B_extme As String = ""
+    Private Const Int_Char As String = ""
+    Private Const Int_Date As String = ""
+    Private Const Int_Integer As String = ""
+    Private Const col_FORM20B_valer As String = ""
+    Private Const col_FORM20B_valchar As String = ""
+    Private Const EntityXMLVersion As Integer = 0
+    Private Const register_address As String = ""
+    Private Const col_reg_add3 As Integer = 0
+    Private Const cReg_add As Integer = 0
+    Private Const cCorp_add As Integer = 0
+    Private Const col_reg_addflag As String = ""
+    Private Const Tbl_city_List As String = ""
+    Private Const col_reg_add_city As String = ""
+    Private Const col_form_citylist_cit_id As String = ""
+    Private Const col_form_citylist_cit_name As String = ""
+    Private Const col_form_citylist_cit_pin As String = ""
+    Private Const col_form_citylist_cit_dist As String = ""
+    Private Const col_form_citylist_cit_std As String = ""
+    Private Const col_form_citylist_state_id As String = ""
+    Private Const col_form_citylist_country_id As String = ""
+    Private Const col_form_citylist_cit_taluka As String = ""
+    Private Const tbl_FORM20B_NOA As String = ""
+    Private Const Abbr_NOA As String = ""
+    Private Const col_FORM20B_abbr As String = ""
+    Private Const Abbr_OtherNOA As String = ""
+    Private Const tbl_FORM20B_OtherNOA As String = ""
+    Private Const col_FORM20B_ID As String = ""
+    Private Const col_FORM20B_NOAID As String = ""
+    Private Const col_FORM20B_typeid As String = ""
+    Private Const col_FORM20B_wcode As String = ""
+    Private Const tbl_FORM20B_major_ReportType As String = ""
+    Private Const col_FORM20B_major_repttype As String = ""
+    Private Const col_FORM20B_major_reptdesc As String = ""
+    Private Const col_FORM20B_major_reptcode As String = ""
+    Private Const col_FORM20B_val1 As Integer = 0
+    Private Const col_FORM20B_val As String = ""
+    Private Const col_FORM20B_othercosno1 As Integer = 0
+    Private Const col_FORM20B_othercosno2 As Integer = 0
+    Private Const col_FORM20B_othercosno As String = ""
+    Private Const col_FORM20B_approvno As String = ""
+    Private Const col_FORM20B_otherapp As String = ""
+    Private Const col_FORM20B_val2 As Integer = 0
+    Private Const col_FORM20B_val3 As Integer = 0
+    Private Const tbl_FORM20B_CodeMaster As String = ""
+    Private Const col_FORM20B_CodeID As String = ""
+    Private Const col_FORM20B_CodeName As String = ""
+    Private NotInheritable Class EnumCoMode
+        Friend Const [AOPConsolidated] As Integer = 0
+    End Class
+    Private NotInheritable Class ErrorType
+        Friend Const [ErrorMessages] As Integer = 0
+    End Class
+
+    ' A database value as text; "" for a null.
+    Private Function NvlS(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return value.ToString
+    End Function
+End Class

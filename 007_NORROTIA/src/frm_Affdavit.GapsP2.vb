@@ -1,0 +1,9 @@
+' Members that frm_Affdavit uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class frm_Affdavit
+    Private NotInheritable Class CommanClass
+        Friend Const [DispName] As String = ""
+        Friend Const [VVCMsg] As String = ""
+    End Class
+End Class

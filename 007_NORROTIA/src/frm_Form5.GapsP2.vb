@@ -1,0 +1,190 @@
+' Members that frm_Form5 uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Controls the code uses that no piece declares are made with the form (New), not placed on it.
+Partial Public Class frm_Form5
+    Private Const cln As Integer = 0
+    Private Const Tbl_Ult_Danni_Queries As String = ""
+    Private Const txt_CodiceEnte As String = ""
+    Private Const Fld_CODICEENTE As Integer = 0
+    Private Const CodiceVariante As String = ""
+    Private Const CodiceRamo As String = ""
+    Friend WithEvents __n9d1e0e2d9459d06523ad13e2 As New TextBox
+    Friend WithEvents __nbd3dd7a61e34584edd374ac1 As New TextBox
+    Private Const demoflag As String = ""
+    Private Const get_data As String = ""
+    Friend WithEvents TextBox56 As New TextBox
+    Friend WithEvents TextBox61 As New TextBox
+    Friend WithEvents TextBox60 As New TextBox
+    Friend WithEvents TextBox63 As New TextBox
+    Friend WithEvents TextBox62 As New TextBox
+    Friend WithEvents TextBox65 As New TextBox
+    Friend WithEvents TextBox64 As New TextBox
+    Friend WithEvents RadioButton14 As New RadioButton
+    Friend WithEvents TextBox74 As New TextBox
+    Private Const strFlag As String = ""
+    Friend WithEvents TextBox137 As New TextBox
+    Friend WithEvents TextBox136 As New TextBox
+    Friend WithEvents TextBox135 As New TextBox
+    Friend WithEvents TextBox157 As New TextBox
+    Friend WithEvents TextBox158 As New TextBox
+    Friend WithEvents TextBox170 As New TextBox
+    Friend WithEvents TextBox169 As New TextBox
+    Friend WithEvents TextBox156 As New TextBox
+    Friend WithEvents TextBox168 As New TextBox
+    Friend WithEvents TextBox155 As New TextBox
+    Friend WithEvents RadioButton15 As New RadioButton
+    Friend WithEvents TextBox167 As New TextBox
+    Friend WithEvents TextBox126 As New TextBox
+    Friend WithEvents TextBox161 As New TextBox
+    Friend WithEvents TextBox128 As New TextBox
+    Friend WithEvents TextBox202 As New TextBox
+    Friend WithEvents TextBox127 As New TextBox
+    Friend WithEvents TextBox129 As New TextBox
+    Friend WithEvents TextBox130 As New TextBox
+    Friend WithEvents TextBox131 As New TextBox
+    Friend WithEvents TextBox48 As New TextBox
+    Friend WithEvents RadioButton9 As New RadioButton
+    Friend WithEvents RadioButton11 As New RadioButton
+    Friend WithEvents CheckBox5 As New CheckBox
+    Friend WithEvents TextBox138 As New TextBox
+    Private Const FHCode As String = ""
+    Friend WithEvents CheckBox6 As New CheckBox
+    Friend WithEvents TextBox171 As New TextBox
+    Friend WithEvents CheckBox7 As New CheckBox
+    Friend WithEvents TextBox204 As New TextBox
+    Friend WithEvents CheckBox8 As New CheckBox
+    Friend WithEvents TextBox237 As New TextBox
+    Friend WithEvents CheckBox9 As New CheckBox
+    Friend WithEvents TextBox270 As New TextBox
+    Friend WithEvents RadioButton7 As New RadioButton
+    Friend WithEvents CheckBox10 As New CheckBox
+    Friend WithEvents TextBox303 As New TextBox
+    Friend WithEvents RadioButton8 As New RadioButton
+    Friend WithEvents RadioButton10 As New RadioButton
+    Friend WithEvents ComboBox9 As New ComboBox
+    Private Const Fhcodeone As String = ""
+    Friend WithEvents ComboBox10 As New ComboBox
+    Private Const titlecodeone As String = ""
+    Friend WithEvents RadioButton26 As New RadioButton
+    Friend WithEvents __ne4c4dc8820db4972223043f6 As New TextBox
+    Private Const __n0bccb20c1e6954898629a4af As String = ""
+    Private Const __n843aca209575764c854c7fa9 As Integer = 0
+    Private Const __nc3aefc14ee1131201d705d4d As String = ""
+    Private Const __n9c9ab1903bd128857c6fee15 As Integer = 0
+    Private Const __n7bff368f1e75148da4270692 As Integer = 0
+    Private Const __n4674d5929bf80d90d5d455d3 As Integer = 0
+    Private Const __n0b57459772db2f3f6986a135 As Integer = 0
+    Private Const __n557c754d26e2667287367a85 As Integer = 0
+    Private Const __nb94f82274fe77dff278988a9 As Integer = 0
+    Private Const __n8193d835eb3a0be71e44c520 As Integer = 0
+    Private Const __n5e85a80a2860b31e0ded8881 As Integer = 0
+    Private Const __n7fac881506fcb40e1779538a As String = ""
+    Private Const __ndc0e9c3658a1a3ed1ec94274 As Integer = 0
+    Private Const __n68aa2e2ee5dff96e3355e6c7 As Integer = 0
+    Private Const __nf334b7ac5bcab376b6d8bcbf As String = ""
+    Private Const __n1f18d650d205d71d934c3646 As Integer = 0
+    Private Const __n77adfc95029e73b173f60e55 As Integer = 0
+    Private Const __nbe626255b985e345f5d5e023 As Integer = 0
+    Private Const __n9c7ab60687139eb2964970da As String = ""
+    Private Const __nebf16fe7c400f116de46b932 As Integer = 0
+    Private Const __n373f49926f195fbfd091394b As String = ""
+    Private Const __n537587babf76979b6002f99f As String = ""
+    Private Const __ne049042885f55a69bb497828 As Integer = 0
+    Private Const __nc04b5bb1a5b2eb3e9cd48054 As Integer = 0
+    Private Const __n29562390b2d654a415390612 As Integer = 0
+    Private Const __nf14d0b72b8bd9edd441c881b As String = ""
+    Private Const __nc34a0b4e6f1297c63e046fcd As String = ""
+    Private Const __n6d7b54f0ec7443b5090dc85a As String = ""
+    Private Const __n50cff72c8e550546d661ec23 As Integer = 0
+    Private Const __nc79b932e1e1da3c0e098e5ad As String = ""
+    Private Const __n44602a999abbebedf7de0ae1 As Integer = 0
+    Private Const __n86cf384458ee22739ac999ee As String = ""
+    Private Const __n5b14ff9634f797f01b64af99 As Integer = 0
+    Private Const __n1627792883c540a7940bb400 As Integer = 0
+    Private Const __nace2f803026668b66bf08686 As Integer = 0
+    Private Const __n42809720add7c9285d851b6b As String = ""
+    Private Const __n52ea4c3bb569c1f05997042a As String = ""
+    Private Const __n3e8bc906d747a3ebcfcef434 As Integer = 0
+    Private Const __ndf5a59a3fc11519aaa5e9566 As Integer = 0
+    Private Const __n3da5c199770b6698291ece54 As Integer = 0
+    Private Const __nffd2b38b328fe2e10d03587f As String = ""
+    Private Const __nba3f41a0f9a89d07b7bfb26e As String = ""
+    Private Const __nf5ced90fd1be73a76a863237 As Integer = 0
+    Private Const __n2d88972e9536ba54deed37db As String = ""
+    Friend WithEvents cboItem2 As New ComboBox
+    Friend WithEvents cboItem3 As New ComboBox
+    Friend WithEvents txtItem1 As New TextBox
+    Friend WithEvents txtItem2 As New TextBox
+    Friend WithEvents txtItem3 As New TextBox
+    Friend WithEvents txtItem4 As New TextBox
+    Friend WithEvents txtItem5 As New TextBox
+    Friend WithEvents txtItem6 As New TextBox
+    Friend WithEvents txtItem7 As New TextBox
+    Friend WithEvents txtItem8 As New TextBox
+    Friend WithEvents txtItem9 As New TextBox
+    Friend WithEvents txtItem10 As New TextBox
+    Friend WithEvents txtItem11 As New TextBox
+    Friend WithEvents txtItem12 As New TextBox
+    Friend WithEvents txtItem13 As New TextBox
+    Friend WithEvents txtItem14 As New TextBox
+    Friend WithEvents txtItem15 As New TextBox
+    Friend WithEvents txtItem16 As New TextBox
+    Friend WithEvents txtItem17 As New TextBox
+    Friend WithEvents txtItem18 As New TextBox
+    Friend WithEvents txtItem19 As New TextBox
+    Friend WithEvents txtItem20 As New TextBox
+    Friend WithEvents txtItem21 As New TextBox
+    Friend WithEvents txtItem22 As New TextBox
+    Friend WithEvents txtItem23 As New TextBox
+    Friend WithEvents txtItem24 As New TextBox
+    Friend WithEvents txtItem25 As New TextBox
+    Friend WithEvents txtItem26 As New TextBox
+    Friend WithEvents txtItem27 As New TextBox
+    Friend WithEvents txtItem28 As New TextBox
+    Friend WithEvents txtItem29 As New TextBox
+    Friend WithEvents txtItem30 As New TextBox
+    Friend WithEvents txtItem31 As New TextBox
+    Friend WithEvents txtItem32 As New TextBox
+    Friend WithEvents txtItem33 As New TextBox
+    Friend WithEvents txtItem34 As New TextBox
+    Friend WithEvents txtItem35 As New TextBox
+    Friend WithEvents txtItem36 As New TextBox
+    Friend WithEvents txtItem37 As New TextBox
+    Friend WithEvents txtItem38 As New TextBox
+    Friend WithEvents txtItem39 As New TextBox
+    Friend WithEvents txtItem40 As New TextBox
+    Friend WithEvents txtItem41 As New TextBox
+    Friend WithEvents txtItem42 As New TextBox
+    Friend WithEvents txtItem43 As New TextBox
+    Friend WithEvents txtItem44 As New TextBox
+    Friend WithEvents txtItem45 As New TextBox
+    Friend WithEvents txtItem46 As New TextBox
+    Friend WithEvents txtItem47 As New TextBox
+    Friend WithEvents txtItem48 As New TextBox
+    Friend WithEvents txtItem49 As New TextBox
+    Friend WithEvents txtItem50 As New TextBox
+    Friend WithEvents txtItem51 As New TextBox
+    Friend WithEvents txtItem52 As New TextBox
+    Friend WithEvents txtItem53 As New TextBox
+    Friend WithEvents txtItem54 As New TextBox
+    Friend WithEvents txtItem55 As New TextBox
+    Friend WithEvents txtItem56 As New TextBox
+    Friend WithEvents txtItem57 As New TextBox
+    Friend WithEvents txtItem58 As New TextBox
+    Friend WithEvents txtItem59 As New TextBox
+    Friend WithEvents txtItem60 As New TextBox
+    Friend WithEvents txtItem61 As New TextBox
+    Friend WithEvents txtItem62 As New TextBox
+    Friend WithEvents txtItem63 As New TextBox
+    Friend WithEvents txtItem64 As New TextBox
+    Friend WithEvents rabOption1 As New RadioButton
+    Friend WithEvents rabOption2 As New RadioButton
+    Friend WithEvents rabOption3 As New RadioButton
+    Friend WithEvents rabOption4 As New RadioButton
+    Friend WithEvents rabOption5 As New RadioButton
+    Friend WithEvents rabOption6 As New RadioButton
+    Private NotInheritable Class W23ACXSRG1
+        Friend Const [companynm] As String = ""
+    End Class
+End Class

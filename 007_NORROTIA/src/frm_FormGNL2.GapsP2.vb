@@ -1,0 +1,45 @@
+' Members that frm_FormGNL2 uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Controls the code uses that no piece declares are made with the form (New), not placed on it.
+Partial Public Class frm_FormGNL2
+    Private Const Tbl_SPR_LANGUAGE As String = ""
+    Private Const Tbl_SPR As String = ""
+    Private Const Tbl_ADRS_AdtRpt As String = ""
+    Private Const gsCPNY_FSC As String = ""
+    Private Const sFrm_AdtYrEndDate As String = ""
+    Friend WithEvents rad_AdtYrEndDate As New RadioButton
+    Private Const gsCPNY_CODE As String = ""
+    Private Const AppThaiBroker As String = ""
+    Private Const sEmpty As String = ""
+    Private Const FrmType48 As Integer = 0
+    Private Const Year_Selected As Integer = 0
+    Friend WithEvents LabelProm1 As New Label
+    Private Const LabelProm2 As Integer = 0
+    Private Const LabelProm3 As Integer = 0
+    Private Const LabelProm4 As Integer = 0
+    Private Const LabelProm5 As Integer = 0
+    Private Const LabelProm6 As Integer = 0
+    Private Const LabelProm7 As Integer = 0
+    Private Const LabelProm8 As Integer = 0
+    Private Const LabelProm9 As Integer = 0
+    Private Const LabelProm10 As Integer = 0
+    Private Const LabelProm11 As Integer = 0
+    Private Const LabelProm12 As Integer = 0
+    Friend WithEvents LabelProm14 As New Label
+    Private Const LabelProm15 As Integer = 0
+    Private Const LabelProm16 As Integer = 0
+    Private Const LabelProm17 As Integer = 0
+    Private Const LabelProm18 As Integer = 0
+    Private Const LabelProm19 As Integer = 0
+    Private Const LabelProm20 As Integer = 0
+    Private Const TVal As String = ""
+    Private Const TypeVal As Integer = 0
+    Private Const FrmType22 As Integer = 0
+
+    ' A database value as text; "" for a null.
+    Private Function get_nvl(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return value.ToString
+    End Function
+End Class

@@ -1,0 +1,38 @@
+' Members that frm_ShareIncreaseDecrease uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class frm_ShareIncreaseDecrease
+    Private Const toAccessAuth As String = ""
+    Private Const toMsgBoxHeader As String = ""
+    Private NotInheritable Class Declaration
+        Friend Const [AuthoirsedCapitalAuthMaster] As String = ""
+        Friend Const [ClassStr] As String = ""
+        Friend Const [CloseButtonText] As String = ""
+        Friend Const [EnterMeetingDateStr] As String = ""
+        Friend Const [FalseConst] As String = ""
+        Friend Const [IncreaseDecreaseMsg] As String = ""
+        Friend Const [IncreaseOrDecreaseValStr] As String = ""
+        Friend Const [InsertButtonText] As String = ""
+        Friend Const [MeetingDateStr] As String = ""
+        Friend Const [MessageBoxButtonOK] As String = ""
+        Friend Const [MessageBoxIconError] As String = ""
+        Friend Const [MessageBoxIconInformation] As String = ""
+        Friend Const [MessageBoxIconWarning] As String = ""
+        Friend Const [NumberStr] As String = ""
+        Friend Const [OneConst] As String = ""
+        Friend Const [PaidUpCapStr] As String = ""
+        Friend Const [PaidUpCapValStr] As String = ""
+        Friend Const [ReseverStr] As String = ""
+        Friend Const [ReseverValStr] As String = ""
+        Friend Const [SaveMsg] As String = ""
+        Friend Const [ShareIncreaseDecreaseTab] As String = ""
+        Friend Const [ShareValChangeTypeStr] As String = ""
+        Friend Const [SharevaltypechangeMsg] As String = ""
+        Friend Const [TreasuryStr] As String = ""
+        Friend Const [TreasuryValStr] As String = ""
+        Friend Const [TrueConst] As String = ""
+        Friend Const [TwoConst] As String = ""
+        Friend Const [UpdateButtonText] As String = ""
+        Friend Const [ZeroConst] As String = ""
+    End Class
+End Class

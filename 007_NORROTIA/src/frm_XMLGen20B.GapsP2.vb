@@ -1,0 +1,114 @@
+' Members that frm_XMLGen20B uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Controls the code uses that no piece declares are made with the form (New), not placed on it.
+Partial Public Class frm_XMLGen20B
+    Private Const ParamSeparator As String = ""
+    Private Const strMessageBoxText As String = ""
+    Friend WithEvents TabPageDir As New TabPage
+    Friend WithEvents TabPageDir34 As New TabPage
+    Private Const GRID_Select_COLUMN As Integer = 0
+    Private Const GRID_ReportApprovedOn_COLUMN As Integer = 0
+    Private Const GRID_DateofSigning_COLUMN As Integer = 0
+    Private Const GRID_DirDetailsNumOfShare_COLUMN As Integer = 0
+    Private Const GRID_DirectorMasterId_COLUMN As Integer = 0
+    Private Const LBasic_directorsconfirmation As String = ""
+    Private Const LBasic_report_approved_on As String = ""
+    Private Const LBasic_Beginning_year As String = ""
+    Private Const LDir34_date As String = ""
+    Private Const LDir35_submitted As String = ""
+    Private Const LBasic_name_of_director_person_authorized As String = ""
+    Private Const TXBasic_name_of_director_person_authorized As String = ""
+    Private Const LBasic_in_part_III_explanation As String = ""
+    Private Const LBasic_in_part_V_explanation As String = ""
+    Private Const LBasic_data_type As String = ""
+    Private Const TXBasic_data_type As String = ""
+    Private Const LDir38_1_name_of_director_person_authorized As String = ""
+    Private Const TXDir38_1_name_of_director_person_authorized As String = ""
+    Private Const LDir38_2_designation_of_director_person_authorized As String = ""
+    Private Const TXDir38_2_designation_of_director_person_authorized As String = ""
+    Private Const LDir34_number_of_fully_paid_bonus_share As String = ""
+    Private Const LDir37_general_manager As String = ""
+    Private Const LDir36_directors As String = ""
+    Private Const LBasic_report_approved As String = ""
+    Private Const LBasic_in_part_III As String = ""
+    Private Const LDir34_date_given As String = ""
+    Private Const LBasic_ifrs As String = ""
+    Private Const RBBasic_ifrs As String = ""
+    Private Const LBasic_date As String = ""
+    Private Const DTBasic_date As String = ""
+    Private Const strConnectionString As String = ""
+    Private Const GRID_Direct_ID_COLUMN As Integer = 0
+    Private Const GRID_DirDetailsPercent_COLUMN As Integer = 0
+    Private Const GRID_DirDetailsSigned_COLUMN As Integer = 0
+    Private Const GRID_Dir34_DateOfAuditors_COLUMN As Integer = 0
+    Private Const GRID_Dir34_DateOfSign_COLUMN As Integer = 0
+    Private Const gc_DemoVersion As String = ""
+    Private Const gc_projectcode As String = ""
+    Private NotInheritable Class clsEnCheshbon
+        Friend Const [CHESHBON] As String = ""
+        Friend Const [KOD] As String = ""
+        Friend Const [SNIF] As String = ""
+        Friend Const [SUG] As String = ""
+        Friend Const [TBL] As String = ""
+    End Class
+    Private NotInheritable Class Grid22A
+        Friend Const [BTN_ISHUR] As String = ""
+        Friend Const [BTN_LO_MAFIK_LECHASA_ACTIVITY_GROUP] As String = ""
+        Friend Const [BTN_SICUM_MASKAMA_GROUP] As String = ""
+        Friend Const [ECONOMIC_QUANTITY] As String = ""
+        Friend Const [IR_MAFIK_LEHAKSA_ACTIVITY_GROUP] As String = ""
+        Friend Const [ISHUR_STATUS] As String = ""
+        Friend Const [ISHUR_STATUS_NO] As String = ""
+        Friend Const [ISHUR_STATUS_YES] As String = ""
+        Friend Const [LO_MAFIK_ISHUR] As String = ""
+        Friend Const [LO_MAFIK_LECHASA_ACTIVITY_GROUP] As String = ""
+        Friend Const [ROW_KOD] As String = ""
+        Friend Const [SICUM_MASKAMA_GROUP] As String = ""
+    End Class
+    Private NotInheritable Class clsEnEntityK
+        Friend Const [DATAKEY] As String = ""
+        Friend Const [ENTITY_NAME] As String = ""
+        Friend Const [TBL] As String = ""
+    End Class
+    Private NotInheritable Class clsEn_Shnaton_P
+        Friend Const [DARGA_ID] As String = ""
+        Friend Const [SNIF_DESCRIPTION] As String = ""
+        Friend Const [TBL] As String = ""
+    End Class
+    Private NotInheritable Class clsEnFieldValue
+        Friend Const [FIELD_ID] As String = ""
+        Friend Const [KOD] As String = ""
+        Friend Const [REF_KOD] As String = ""
+        Friend Const [TBL] As String = ""
+        Friend Const [VAL_NO] As String = ""
+        Friend Const [VAL_YES] As String = ""
+        Friend Const [VALUE] As String = ""
+    End Class
+    Private NotInheritable Class clsEnDarga
+        Friend Const [DES_PIRUT] As String = ""
+        Friend Const [KOD] As String = ""
+        Friend Const [TBL] As String = ""
+    End Class
+    Private NotInheritable Class clsEn931
+        Friend Const [ECONOMIC_QUANTITY] As String = ""
+        Friend Const [GROUP_ID] As String = ""
+        Friend Const [IR_MAFIK_LEHAKSA_ACTIVITY] As String = ""
+        Friend Const [ISHUR_ID] As String = ""
+        Friend Const [KOD] As String = ""
+        Friend Const [PATUR_KOD] As String = ""
+        Friend Const [PER_ID] As String = ""
+        Friend Const [SUG_ISHUR] As String = ""
+        Friend Const [TBL] As String = ""
+    End Class
+
+    ' The digits of a grid value as a number, e.g. "#12" gives 12; the marker is the character
+    ' that may stand before them. A value with no digits gives 0.
+    Private Function extractNumber(ByVal value As Object, ByVal marker As String) As Double
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Dim text As String = value.ToString.Replace(marker, "").Trim
+        Dim m As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(text, "-?[0-9]+(\.[0-9]+)?")
+        If Not m.Success Then Return 0
+        Return Val(m.Value)
+    End Function
+End Class

@@ -1,0 +1,7 @@
+' Members that princhg uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class princhg
+    Private Const gstrSaveFilepath As String = ""
+    Private Const gstrclient As String = ""
+End Class

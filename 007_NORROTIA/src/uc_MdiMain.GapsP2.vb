@@ -1,0 +1,90 @@
+' Members that uc_MdiMain uses and no piece declares, written from their callers.
+' The named values below (table, column, key, message and caption names) are values the code
+' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+Partial Public Class uc_MdiMain
+    Private Const CompanyTypeCompany As String = ""
+    Private Const ContextMenuStrip14 As String = ""
+    Private Const ContextMenuStrip28 As String = ""
+    Private Const ContextMenuStrip22 As String = ""
+    Private Const DS_Company_Id As String = ""
+    Private Const TBL_FB_Form_DPT3_DB As String = ""
+    Private Const DPT3_TITLE As String = ""
+    Private Const TBL_FB_Form_ADT_1 As String = ""
+    Private Const ADT1_TITLE As String = ""
+    Private Const TBL_FB_Form18 As String = ""
+    Private Const DS_COMPANY_MAS_MODE As String = ""
+    Private Const DS_COMPANY_MAS_MODE_FALSE As String = ""
+    Private Const W2_ETRADE_INVESTER As String = ""
+    Private Const W2_XBRLNET As String = ""
+    Private Const W2_DANED_XBRL As String = ""
+    Private Const w2_XBRLSPECS As String = ""
+    Private NotInheritable Class MsgConstValue
+        Friend Const [msgc_5] As String = ""
+        Friend Const [msgHead_AddCompany] As String = ""
+    End Class
+    Private NotInheritable Class RegTBL
+        Friend Const [GI_VALUE] As String = ""
+        Friend Const [TBL_FB_GeneralInfo] As String = ""
+        Friend Const [TBL_Form23] As String = ""
+    End Class
+    Private NotInheritable Class QueryString
+        Friend Const [DS_COMPANY_MAS_MODE] As String = ""
+        Friend Const [DS_COMPANY_MAS_MODE_FALSE] As String = ""
+        Friend Const [DS_FB_Form1A_Director] As String = ""
+        Friend Const [QS_ADD] As String = ""
+        Friend Const [QS_UPDATE] As String = ""
+    End Class
+    Private NotInheritable Class FB1DT
+        Friend Const [Fld_CM_FINANCIAL_YEAR] As String = ""
+        Friend Const [fld_CM_FROM_DATE] As String = ""
+        Friend Const [fld_CM_NO_OF_DIRECTOR] As String = ""
+        Friend Const [fld_CM_PERIOD] As String = ""
+        Friend Const [fld_CM_TO_DATE] As String = ""
+        Friend Const [fld_MBP1PeriodPrint] As String = ""
+        Friend Const [fld_PeroidofperiodR] As String = ""
+        Friend Const [fld_PeroidtoperiodR] As String = ""
+        Friend Const [tbl_FB_CompanyMaster1] As String = ""
+        Friend Const [TBL_FB_CompanyMaster3] As String = ""
+        Friend Const [tbl_FB_Form1A_Director] As String = ""
+    End Class
+    Private NotInheritable Class General
+        Friend Const [Financial_Year] As String = ""
+        Friend Const [G_DEFAULT] As String = ""
+        Friend Const [G_FORMGNL2_TEMPLATE_FORM28] As String = ""
+        Friend Const [G_FORMGNL3_TEMPLATE_FORM29] As String = ""
+        Friend Const [G_NOTEXIST] As String = ""
+        Friend Const [G_REGISTER_AOC] As String = ""
+        Friend Const [G_REGISTER_CHG] As String = ""
+        Friend Const [G_REGISTER_MBP] As String = ""
+        Friend Const [G_REGISTER_MBP_3] As String = ""
+        Friend Const [M_QS_NEW] As String = ""
+        Friend Const [SetFinancialPeriod] As String = ""
+    End Class
+    Private NotInheritable Class MiV
+        Friend NotInheritable Class Tbl
+            Friend Const [BoardMeeting] As String = ""
+            Friend Const [Commitee] As String = ""
+            Friend Const [Form2] As String = ""
+            Friend Const [Form8] As String = ""
+        End Class
+        Friend NotInheritable Class Var
+            Friend Const [appName] As String = ""
+            Friend Const [BalanceYear] As String = ""
+            Friend Const [CompanyType] As String = ""
+            Friend Const [CompanyTypeDefECA4] As String = ""
+            Friend Const [CompanyTypeLLP] As String = ""
+            Friend Const [FinancialYear] As String = ""
+            Friend Const [Form17] As String = ""
+            Friend Const [Form2] As String = ""
+            Friend Const [Form5] As String = ""
+            Friend Const [Form8] As String = ""
+            Friend Const [FormAOC4] As String = ""
+            Friend Const [FormECA4] As String = ""
+            Friend Const [HasParameterDirectors] As String = ""
+            Friend NotInheritable Class MenuOptions
+                Friend Const [Create] As String = ""
+                Friend Const [Update] As String = ""
+            End Class
+        End Class
+    End Class
+End Class
