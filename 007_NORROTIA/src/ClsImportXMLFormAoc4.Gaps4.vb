@@ -1,4 +1,6 @@
 ' Members that the pieces of ClsImportXMLFormAoc4 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class ClsImportXMLFormAoc4
     Friend Function _getCode3Icewil(ByVal arg1 As Object) As Object
         Return Nothing
@@ -41,7 +43,7 @@ Partial Class ClsImportXMLFormAoc4
     End Function
     Friend Const CompanyLimitedByGuareeComCat As String = ""
     Friend NotInheritable Class Configurations
-        Public Const machineName As String = ""
+        Public Const machineName As String = "machineName"
     End Class
     Friend NotInheritable Class ConstantData
         Public Const MCAEnableVal As String = ""

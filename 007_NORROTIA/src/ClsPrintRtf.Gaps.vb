@@ -1,4 +1,6 @@
 ' Members that the pieces of ClsPrintRtf use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class ClsPrintRtf
     Friend Const BookMark_Pretext As String = ""
     Friend Const CADD1 As String = ""
@@ -10,11 +12,14 @@ Partial Class ClsPrintRtf
     Friend Function GetWorkingPeriod() As Object
         Return Nothing
     End Function
-    Friend Function GetYearNo() As Object
-        Return Nothing
+    Friend Function GetYearNo() As Integer
+        ' The financial year worked on.
+        Return FinYear
     End Function
-    Friend Function JoinAddress(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
-        Return Nothing
+    Friend Function JoinAddress(ByVal line1 As Object, ByVal line2 As Object, ByVal line3 As Object) As String
+        ' The address lines that are not empty, joined by ", ".
+        Dim parts = New Object() {line1, line2, line3}.Where(Function(x) x IsNot Nothing AndAlso Not IsDBNull(x) AndAlso CStr(x).Trim.Length > 0).Select(Function(x) CStr(x).Trim)
+        Return String.Join(", ", parts)
     End Function
     Friend NotInheritable Class modReadRtf
         Public Shared Function CopyRtf(ParamArray args() As Object) As String

@@ -1,4 +1,6 @@
 ' Members that the pieces of ClsSh3 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class ClsSh3
     Friend NotInheritable Class DateType
         Public Const FirstQuarter As String = ""

@@ -1,6 +1,9 @@
 ' Members that the pieces of Clsloan use and no piece declares, written from their callers.
 Partial Class Clsloan
-    Friend Sub setnodetext(ParamArray args() As Object)
+    ' Puts the text into an RTF text node (a text node keeps its text in NodeKey).
+    Friend Sub setnodetext(ByVal node As Global.Net.Sgoliver.NRtfTree.Core.RtfTreeNode, ByVal text As String)
+        If node Is Nothing Then Exit Sub
+        node.NodeKey = If(text, "")
     End Sub
     Friend Sub assignbookmarkvalue_part1(ParamArray args() As Object)
     End Sub

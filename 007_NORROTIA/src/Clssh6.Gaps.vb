@@ -1,4 +1,6 @@
 ' Members that the pieces of Clssh6 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class Clssh6
     Friend Sub CleanRtf(ByVal arg1 As Object)
     End Sub
@@ -19,12 +21,12 @@ Partial Class Clssh6
     Friend Const CONST_InvoiceType_Wait As String = ""
     Friend CONST_InvoiceType_Wait_name As Object
     Friend NotInheritable Class CONST_sh6_Invoice
-        Public Const CONST_did As String = ""
+        Public Const CONST_did As String = "CONST_did"
         Public Const CONST_dinvdate As String = ""
     End Class
     Friend CONST_sh6_Sunmary As Object
     Friend NotInheritable Class CONST_sh6_TrustPayment
-        Public Const CONST_Bank_Name As String = ""
+        Public Const CONST_Bank_Name As String = "CONST_Bank_Name"
         Public Const CONST_Trace_Code1 As String = ""
         Public Const CONST_dAname_Note As String = ""
         Public Const CONST_dFile_NoITEM As String = ""

@@ -1742,7 +1742,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.Controls.Add(Me.txtDirectorAddressT3)
         Me.cmbStateName = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbStateName)
-        Me.lstvwDirector = New WebControl.WebCombo()
+        Me.lstvwDirector = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lstvwDirector)
         Me.TextBox6 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox6)
@@ -1819,7 +1819,7 @@ Partial Class DirectorMasterAddidtionldetails
     Friend WithEvents txtDirectorAddressT2 As WebControl.WebTextBox
     Friend WithEvents txtDirectorAddressT3 As WebControl.WebTextBox
     Friend WithEvents cmbStateName As WebControl.WebCombo
-    Friend WithEvents lstvwDirector As WebControl.WebCombo
+    Friend WithEvents lstvwDirector As System.Windows.Forms.ListView
     Friend WithEvents TextBox6 As WebControl.WebTextBox
     Friend WithEvents chkcor As WebControl.WebCheckBox
     Friend WithEvents CheckBox3 As WebControl.WebCheckBox

@@ -1,4 +1,6 @@
 ' Members that the pieces of FORMDPT_3 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class FORMDPT_3
     Friend Sub Add_Total_I_IIC()
     End Sub
@@ -128,7 +130,8 @@ Partial Class FORMDPT_3
         Public Const SLoginId As String = ""
         Public Const Year As String = ""
     End Class
-    Friend Function Pesan(ByVal arg1 As Object) As String
+    Friend Function Pesan(ByVal id As Object) As String
+        ' Hidden-value text lookup: plain stand-in, gives "" for every id.
         Return ""
     End Function
     Friend Const QuarterNo As String = ""

@@ -4,8 +4,10 @@ Partial Class FormINC29Capitalstruct
     Private BATAS_MODAL As Object
     Private BATAS_SAHAM As Object
     Friend NotInheritable Class DBApp
+        ''' <summary>Null or DBNull as empty text.</summary>
         Public Shared Function GetString(ParamArray args() As Object) As Object
-            Return Nothing
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
+            Return CStr(args(0))
         End Function
         ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function IfNull(ParamArray args() As Object) As Object

@@ -43,4 +43,8 @@ Partial Public Class FormSH_3Excel
         Friend Shared Sub setLanguage(ByVal form As Form)
         End Sub
     End Class
+    Private RESPONC As System.Windows.Forms.DialogResult
+    Private resa As System.Windows.Forms.DialogResult
+    Private resp As System.Windows.Forms.DialogResult
+    Private response As System.Windows.Forms.DialogResult
 End Class

@@ -27,4 +27,10 @@ Partial Public Class FrmMBP_3Excel
         If isNull Then Return ""
         Return value.ToString
     End Function
+
+    ' True when the text is a whole or decimal number.
+    Private Function IsValidNumberOrDouble(ByVal value As String) As Boolean
+        Dim d As Double
+        Return Double.TryParse(value, d)
+    End Function
 End Class

@@ -45,8 +45,9 @@ Partial Class Frm_CompanyMas
     Private Sub DirectoryAdd_fun()
     End Sub
     Friend NotInheritable Class ELib
+        ' Message texts by id are values the code hides: a plain stand-in that returns "".
         Public Shared Function getMsg(ParamArray args() As Object) As Object
-            Return Nothing
+            Return ""
         End Function
         ''' <summary>Only digits and hyphens.</summary>
         Public Shared Function ValidateForNumberWithHyphen(ParamArray args() As Object) As Object
@@ -91,8 +92,9 @@ Partial Class Frm_CompanyMas
         Public Shared Save_Confirmation As Object
     End Class
     Friend NotInheritable Class MsgReadDb
+        ' Message texts by id are values the code hides: a plain stand-in that returns "".
         Public Shared Function Msg_Txt(ParamArray args() As Object) As Object
-            Return Nothing
+            Return ""
         End Function
     End Class
     Private PubApplicationTitle As Object

@@ -99,7 +99,7 @@ Partial Class Frm_MBPExcel1
     Friend ValueTypeDate As Object
     Friend msgBox_Error_Data_To As Object
     Friend msgBox_Error_Data_To_3 As Object
-    Friend msgBox_Error_Data_To_1 As Integer = 1
+    Friend msgBox_Error_Data_To_1 As Object
     Friend msgBox_Error_Data_To_4 As Object
     Friend msgBox_Error_Data_To_5 As Object
 End Class

@@ -118,7 +118,7 @@ Partial Public Class Frm_Transdetails
     End Sub
     Private Sub Cmb_load_checklgf()
         Dim Obj_Authcap_BLL As AuthCapital_BLL
-        Dim objBrasatiaException As Object
+        Dim objBrasatiaException As BrasatiaException.BrasatiaException
         ' A fresh exception object is passed into each business-layer call. Both references are
         ' cleared afterwards, so nothing is kept between loads.
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
@@ -145,7 +145,7 @@ Partial Public Class Frm_Transdetails
     End Sub
     Private Sub cmb_load_frmlgf()
         Dim Obj_shld_BLL As ShareLedgerFolio_BLL
-        Dim objBrasatiaException As Object
+        Dim objBrasatiaException As BrasatiaException.BrasatiaException
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_shld_BLL = New ShareLedgerFolio_BLL
         ' Stores the folio rows that both folio loaders later filter by Transnameid.
@@ -156,7 +156,7 @@ Partial Public Class Frm_Transdetails
     Private Sub cmb_load_topdetails()
         Dim Obj_shld_BLL As ShareLedgerFolio_BLL
         Dim ds_tranfrShld As Object
-        Dim objBrasatiaException As Object
+        Dim objBrasatiaException As BrasatiaException.BrasatiaException
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_shld_BLL = New ShareLedgerFolio_BLL
         ds_tranfrShld = Obj_shld_BLL.GetDataListsplist(lngcmpcd, objBrasatiaException)
@@ -166,7 +166,7 @@ Partial Public Class Frm_Transdetails
     Private Sub cmb_load_perdetails()
         Dim Obj_appmas_BLL As ApplicantMas_BLL
         Dim ds_clnt As Object
-        Dim objBrasatiaException As Object
+        Dim objBrasatiaException As BrasatiaException.BrasatiaException
         objBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
         Obj_appmas_BLL = New ApplicantMas_BLL
         ds_clnt = Obj_appmas_BLL.GetDatalist(lngcmpcd, objBrasatiaException)

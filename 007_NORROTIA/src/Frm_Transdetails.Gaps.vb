@@ -1,4 +1,6 @@
 ' Members that the pieces of Frm_Transdetails use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class Frm_Transdetails
     Friend Sub ApplyCultureSettings(ByVal arg1 As Object)
     End Sub
@@ -13,7 +15,7 @@ Partial Class Frm_Transdetails
         Public Const NULLVAL As Double = 0
     End Class
     Friend NotInheritable Class ConstSET
-        Public Const Allotid As String = ""
+        Public Const Allotid As String = "Allotid"
         Public Const Appid As String = ""
         Public Const CertNo As String = ""
         Public Const CetyNo As String = ""
@@ -92,7 +94,7 @@ Partial Class Frm_Transdetails
         Public Shared nb As Object
         Public Const numerator As String = ""
         Public Const ptid As String = ""
-        Public Const reps_data As String = ""
+        Public Const reps_data As String = "reps_data"
         Public Const source_amount As String = ""
         Public Const startdate As String = ""
         Public Const statuscode As String = ""

@@ -1,4 +1,6 @@
 ' Members that the pieces of Frm_genrateMGT7 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class Frm_genrateMGT7
     Friend Sub AddControlsForModelsheet()
     End Sub
@@ -42,7 +44,7 @@ Partial Class Frm_genrateMGT7
     End Function
     Friend DemoMode As Object
     Friend NotInheritable Class dN
-        Public Const Dt1 As String = ""
+        Public Const Dt1 As String = "Dt1"
         Public Const fld3 As String = ""
     End Class
     Public ewr As Object
@@ -201,10 +203,10 @@ Partial Class Frm_genrateMGT7
     Friend WithEvents sprShareTransfer As New AxOWC11.AxSpreadsheet
     Friend Sub SubmitMemberData()
     End Sub
-    Friend Const TBL_CapitalisationProfits As String = ""
-    Friend Const TBL_CHANGECAPITAL As String = ""
+    Friend Const TBL_CapitalisationProfits As String = "CapitalisationProfits"
+    Friend Const TBL_CHANGECAPITAL As String = "CHANGECAPITAL"
     Friend NotInheritable Class tn
-        Public Const fld188 As String = ""
+        Public Const fld188 As String = "fld188"
         Public Const fld39 As String = ""
         Public Const fld48 As String = ""
         Public Const fld49 As String = ""

@@ -314,9 +314,6 @@ Partial Class LoadAllCompany
         Me.GradientPanel1.PerformLayout()
         CType(Me.gdv_dirDetails, System.ComponentModel.ISupportInitialize).EndInit()
         Me._gridRow = New System.Windows.Forms.DataGridViewRow()
-        Me.Controls.Add(Me._gridRow)
-        Me._gridRow = New WebControl.WebTextBox()
-        Me.Controls.Add(Me._gridRow)
         Me.ResumeLayout(False)
 
     End Sub
@@ -339,5 +336,5 @@ Partial Class LoadAllCompany
     Friend WithEvents chk_dir As System.Windows.Forms.CheckBox
     Friend WithEvents txt_search As WebControl.WebTextBox
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents _gridRow As WebControl.WebTextBox
+    Friend _gridRow As System.Windows.Forms.DataGridViewRow
 End Class

@@ -2550,8 +2550,6 @@ Partial Class MdiMain
         Me.MnuitmNetWrth = New WebControl.WebTextBox()
         Me.Controls.Add(Me.MnuitmNetWrth)
         Me.pmAuthPM = New System.Windows.Forms.ToolStripMenuItem()
-        Me.frm = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm)
         Me.mnuDocking = New System.Windows.Forms.ToolStripMenuItem()
         Me.gFinTo = New WebControl.WebTextBox()
         Me.Controls.Add(Me.gFinTo)
@@ -2597,7 +2595,7 @@ Partial Class MdiMain
     Friend WithEvents btnMgtComplaie As System.Windows.Forms.Button
     Friend WithEvents MnuitmNetWrth As WebControl.WebTextBox
     Friend WithEvents pmAuthPM As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents frm As WebControl.WebTextBox
+    Friend frm As System.Windows.Forms.DialogResult
     Friend WithEvents mnuDocking As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents gFinTo As WebControl.WebTextBox
     Friend WithEvents gFinFrom As WebControl.WebTextBox

@@ -1,9 +1,15 @@
 ' Members that the pieces of MdiMain use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class MdiMain
     Friend Const AuditorCompAddress As String = ""
-    Friend bln_IsCombo As Object
-    Friend bln_IsNetWork As Object
-    Friend Const CAPTION As String = ""
+    Friend bln_IsCombo As Boolean
+    Friend bln_IsNetWork As Boolean
+    Friend ReadOnly Property CAPTION As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Function CheckForFinacialYearAvilable(ByVal arg1 As Object) As Boolean
         Return False
     End Function
@@ -12,14 +18,19 @@ Partial Class MdiMain
     Public Function ChkValue(ByVal arg1 As Object) As Boolean
         Return False
     End Function
-    Friend ComID As Object
+    ' The company worked on.
+    Friend ReadOnly Property ComID As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend NotInheritable Class Common_BoardMeetingConst
         Public Const sharebMasterBmaster As String = ""
         Public Const sharebmaster As String = ""
     End Class
     Friend COYID As Object
-    Friend csDisabled As Object
-    Friend csEnabled As Object
+    Friend Const csDisabled As Boolean = False
+    Friend Const csEnabled As Boolean = True
     Friend csEnabledA As Object
     Friend csGenerateXml As Object
     Friend Function ENVSChkValidate() As Object
@@ -55,7 +66,11 @@ Partial Class MdiMain
             Return FinYear
         End Get
     End Property
-    Friend Const gstrSoftwareName As String = ""
+    Friend ReadOnly Property gstrSoftwareName As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Function IsInternetAvailable() As Boolean
         Return False
     End Function
@@ -64,8 +79,8 @@ Partial Class MdiMain
     End Function
     Friend Sub LoadCompanySettings()
     End Sub
-    Friend One As Object
-    Friend OneOption As Object
+    Friend Const One As Integer = 1
+    Friend OneOption As Boolean
     Friend Sub php()
     End Sub
     Friend Sub phq()
@@ -85,7 +100,7 @@ Partial Class MdiMain
     Friend table_transfer As Object
     Friend Const tbldesigMaster As String = ""
     Friend Const tblFirmMaster As String = ""
-    Friend Two As Object
+    Friend Const Two As Integer = 2
     Friend NotInheritable Class W23AC_CommonConst
         Public Const TaggingLogtoXbrlPath As String = ""
         Public Const TaggingPath As String = ""
@@ -93,13 +108,17 @@ Partial Class MdiMain
     End Class
     Friend Const wBizsno As String = ""
     Friend NotInheritable Class WebUtil_23ACCs
-        Public Const COYID As String = ""
+        Public Shared ReadOnly Property COYID As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Public Const IsLoadRec_GL9_And_GL3 As String = ""
     End Class
     Friend Sub WriteLog(ByVal arg1 As Object)
     End Sub
-    Friend Zero As Object
-    Friend ZeroInt As Object
+    Friend Const Zero As Integer = 0
+    Friend Const ZeroInt As Integer = 0
     ' Members other screens reach through the main window.
     Public Shared ReadOnly Property ApplicationTitle As String
         Get
@@ -141,10 +160,10 @@ Partial Class MdiMain
         End Get
     End Property
     Public WithEvents zml_trvMenu As New TreeView
-    ' Avoids generating the XML twice: gives True when the named form has its XML generated already;
-    ' nothing records that here, so it is always False.
+    ' The gate before an XML generation screen opens: True lets it open. Nothing here records a
+    ' reason to hold it back, so generation is always allowed.
     Public Function Fnavoidinggeneratexml(ByVal formName As Object) As Boolean
-        Return False
+        Return True
     End Function
     ' Selects the bookmark in the active document screen, when it has one.
     Public Sub ShowBookMarkSelection(ByVal bookmarkName As Object)

@@ -1002,12 +1002,10 @@ Partial Class RegisterMBP_4
         Me.Controls.Add(Me.txtDateFrom)
         Me.txtDateTo = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.txtDateTo)
-        Me.mnucopypaste = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.mnucopypaste)
+        Me.mnucopypaste = New System.Windows.Forms.ContextMenuStrip()
         Me.dgv_4_checklist = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.dgv_4_checklist)
-        Me.cms_shortcut = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.cms_shortcut)
+        Me.cms_shortcut = New System.Windows.Forms.ContextMenuStrip()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1084,7 +1082,7 @@ Partial Class RegisterMBP_4
     Friend WithEvents Column8 As GenericDataGridView.GenericDataGridView.CalendarColumn
     Friend WithEvents txtDateFrom As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtDateTo As System.Windows.Forms.DateTimePicker
-    Friend WithEvents mnucopypaste As WebControl.WebTextBox
+    Friend WithEvents mnucopypaste As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents dgv_4_checklist As System.Windows.Forms.DataGridView
-    Friend WithEvents cms_shortcut As WebControl.WebTextBox
+    Friend WithEvents cms_shortcut As System.Windows.Forms.ContextMenuStrip
 End Class

@@ -30,10 +30,10 @@ Partial Class RegisterMBP_4
     Friend Function GetXMsg(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend txtexpend As New TextBox
-    Friend txtreceipt As New TextBox
-    Friend txtprojexpend As New TextBox
-    Friend txtprojgrntuse As New TextBox
+    Friend txtexpend As Object
+    Friend txtreceipt As Object
+    Friend txtprojexpend As Object
+    Friend txtprojgrntuse As Object
     Friend P_User_info As Object
     Friend Sub Load_Images(ParamArray args() As Object)
     End Sub
@@ -46,8 +46,8 @@ Partial Class RegisterMBP_4
     Friend strNoSign As Object
     Friend strSign3 As Object
     Friend strNoSign3 As Object
-    Friend txtpartcpant As New TextBox
-    Friend txtpartcpanteligible As New TextBox
+    Friend txtpartcpant As Object
+    Friend txtpartcpanteligible As Object
     Friend LoadId As Object
     Friend amtapp As Object
     Friend amtgrntrecdash As Object

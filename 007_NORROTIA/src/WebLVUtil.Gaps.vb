@@ -1,4 +1,6 @@
 ' Members that the pieces of WebLVUtil use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class WebLVUtil
     ' Windows list-view and header-control messages and flags (commctrl.h); SendMessageA is used,
     ' so the ANSI header messages apply. CMB_NWS marks "no column sorted yet".

@@ -15,4 +15,12 @@ Partial Public Class clsPrintADT1
         If isNull Then Return ""
         Return value.ToString
     End Function
+
+    Private NotInheritable Class Portal
+        ' A database value as text; "" for a null.
+        Friend Shared Function nullToString(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString
+        End Function
+    End Class
 End Class

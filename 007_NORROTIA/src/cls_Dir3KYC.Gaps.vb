@@ -1,4 +1,6 @@
 ' Members that the pieces of cls_Dir3KYC use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class cls_Dir3KYC
     ''' <summary>
     ''' The values this class reads through DataRef. Txt.Value(n) and Num.Value(n) are hidden-value

@@ -1,4 +1,6 @@
 ' Members that the pieces of cls_GenerateXMLForm66 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class cls_GenerateXMLForm66
     Friend JOConvert As Object
     Friend Function JoCvtNonDateXMLConst(ByVal arg1 As Object) As Object
@@ -18,7 +20,7 @@ Partial Class cls_GenerateXMLForm66
         Public Const Constsix As String = ""
         Public Const Flase As String = ""
         Public Const OneConst As String = ""
-        Public Const StrAddress As String = ""
+        Public Const StrAddress As String = "StrAddress"
         Public Const StrAddress1 As String = ""
         Public Const StrAddress2 As String = ""
         Public Const StrAddress3 As String = ""

@@ -42,7 +42,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_AddressID As Object
     Friend cnst_Filter_AddressID As Object
     Friend cnst_Filter_Person As Object
-    Friend cnst_str_Desig_1 As Integer = 1
+    Friend cnst_str_Desig_1 As Object
     Friend cnst_Tab_Description_Master As Object
     Friend cnst_DataType_Decimal As Object
     Friend cnst_str_ASSESSOR_PAN As Object
@@ -118,7 +118,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend NotInheritable Class cnst_str_Jurisdiction_Detail_1
         Public Shared Trim As Object
     End Class
-    Friend cnst_str_Jurisdiction_Col_1 As Integer = 1
+    Friend cnst_str_Jurisdiction_Col_1 As Object
     Friend NotInheritable Class cnst_str_Jurisdiction_Detail_2
         Public Shared Trim As Object
     End Class
@@ -135,7 +135,7 @@ Partial Class cls_GenerateXML_FormINC22
         Public Shared Trim As Object
     End Class
     Friend cnst_Filter_Option_Field As Object
-    Friend cnst_str_Choice_1 As Integer = 1
+    Friend cnst_str_Choice_1 As Object
     Friend cnst_str_Choice_2 As Object
     Friend NotInheritable Class cnst_str_Master_Description
         Public Shared Trim As Object
@@ -145,7 +145,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend NotInheritable Class cnst_str_Country_1
         Public Shared Trim As Object
     End Class
-    Friend cnst_Filter_Country_1 As Integer = 1
+    Friend cnst_Filter_Country_1 As Object
     Friend NotInheritable Class cnst_str_Country_2
         Public Shared Trim As Object
     End Class
@@ -161,11 +161,11 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_Status_Note As Object
     Friend cnst_str_Desig_9 As Object
     Friend cnst_str_Category As Object
-    Friend cnst_str_Category_1 As Integer = 1
+    Friend cnst_str_Category_1 As Object
     Friend cnst_str_Category_2 As Object
     Friend cnst_str_Category_3 As Object
     Friend cnst_str_Category_4 As Object
-    Friend cnst_str_Option_1 As Integer = 1
+    Friend cnst_str_Option_1 As Object
     Friend cnst_str_Option_2 As Object
     Friend gco_UserContext As Object
 End Class

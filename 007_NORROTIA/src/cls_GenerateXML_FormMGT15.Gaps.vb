@@ -1,4 +1,6 @@
 ' Members that the pieces of cls_GenerateXML_FormMGT15 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class cls_GenerateXML_FormMGT15
     Friend Const BeanMgt15 As String = ""
     Friend Const Beanmgt15DirectorOfficer As String = ""
@@ -62,7 +64,7 @@ Partial Class cls_GenerateXML_FormMGT15
         Return ""
     End Function
     Friend NotInheritable Class mdsEntity
-        Public Const ApprovedValue As String = ""
+        Public Const ApprovedValue As String = "ApprovedValue"
         Public Const City As String = ""
         Public Const CityMasCode As String = ""
         Public Const CompanyName As String = ""

@@ -316,4 +316,16 @@ Partial Public Class cls_GenerateXML_FormMGT7
         If String.Equals(Trim(comboText), Trim(kindText), StringComparison.OrdinalIgnoreCase) Then Return CDbl(amount) * factor
         Return 0
     End Function
+    Private Const _STAxRESULT_1 As String = ""
+    Friend Const FIELD_Char1 As String = ""
+    Friend Const FIELD_Value As String = ""
+    Friend Const FIELD_Summary As String = ""
+    Friend Const FIELD_DetailCode As String = ""
+    Friend Const FORMAT_DateTime As String = ""
+    Friend Const FORMAT_INTER2 As String = ""
+    Friend Const TABLE_Details As String = ""
+    Friend Const TABLE_FormInfor As String = ""
+    Friend Const TYPE_PAYMENT_BULK As String = ""
+    Friend Const TYPE_PAYMENT_NORMAL As String = ""
+    Friend Const TYPE_PAYMENT_OTHER As String = ""
 End Class

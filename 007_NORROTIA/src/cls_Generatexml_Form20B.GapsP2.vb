@@ -75,4 +75,13 @@ Partial Public Class cls_Generatexml_Form20B
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
         Return value.ToString
     End Function
+
+    ' Text made safe inside an XML element.
+    Private Function EWXMLFixValue(ByVal value As String) As String
+        If value Is Nothing Then Return ""
+        Return value.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;").Replace("'", "&apos;")
+    End Function
+    Private Const tbl_FORM20B_addl_info As String = ""
+    Private Const tbl_FORM20B_general As String = ""
+    Private Const tbl_FORM20B_summ_Details As String = ""
 End Class

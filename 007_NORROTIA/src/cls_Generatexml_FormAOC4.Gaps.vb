@@ -1,4 +1,6 @@
 ' Members that the pieces of cls_Generatexml_FormAOC4 use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class cls_Generatexml_FormAOC4
     Friend Function aa(ByVal arg1 As Object) As String
         Return ""
@@ -9,8 +11,9 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Function AmendmentBooleanFlga() As Object
         Return Nothing
     End Function
-    Friend Function AppendTabs(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function AppendTabs(ByVal level As Object) As String
+        ' One tab per nesting level of the XML being written.
+        Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
     Friend AppName As Object
     Friend Const B2001 As String = ""
@@ -50,8 +53,9 @@ Partial Class cls_Generatexml_FormAOC4
         Return CDec(Conversion.Val(CStr(value).Replace(",", "")))
     End Function
     Friend Const CPYear As String = ""
-    Friend Function CreateTabSpace(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CreateTabSpace(ByVal level As Object) As String
+        ' One tab per nesting level of the XML being written.
+        Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
     Friend Const CRNo As String = ""
     Friend Const CRNo2 As String = ""
@@ -131,15 +135,17 @@ Partial Class cls_Generatexml_FormAOC4
     Friend Function GetUnitText(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As Object
         Return Nothing
     End Function
-    Friend Function GetXmlText(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing, Optional ByVal arg3 As Object = Nothing, Optional ByVal arg4 As Object = Nothing) As Object
-        Return Nothing
+    Friend Function GetXmlText(ByVal level As Object, Optional ByVal arg2 As Object = Nothing, Optional ByVal arg3 As Object = Nothing, Optional ByVal arg4 As Object = Nothing) As String
+        ' One tab per nesting level of the XML being written.
+        Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
     Friend NotInheritable Class GFormType
         Public Const Form23AC_XBRL As String = ""
     End Class
     Friend gsAddressEmpty As Object
-    Friend Function gsTab(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function gsTab(ByVal level As Object) As String
+        ' One tab per nesting level of the XML being written.
+        Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
     Friend Function GtHText5(ByVal arg1 As Object) As String
         Return ""

@@ -29,8 +29,9 @@ Partial Class formAOC4
     End Sub
     Private Sub FormatExcelRecords()
     End Sub
+    ' No translations ship with the program, so a text is shown as stored.
     Private Function GetLocalizedString(ByVal p1 As Object) As Object
-        Return Nothing
+        Return p1
     End Function
     Private Label482 As Object
     Private Label612 As Object
@@ -183,4 +184,13 @@ Partial Class formAOC4
             Me.Text = opt
         End Sub
     End Class
+End Class
+Partial Class formAOC4
+    Friend WithEvents TextBox1 As New TextBox
+    Friend WithEvents TextBox2 As New TextBox
+    Friend WithEvents TextBox3 As New TextBox
+    Friend WithEvents TextBox4 As New TextBox
+    Friend WithEvents TextBox5 As New TextBox
+    Friend WithEvents TextBox6 As New TextBox
+    Friend WithEvents TextBox7 As New TextBox
 End Class

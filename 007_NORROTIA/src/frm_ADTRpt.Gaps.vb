@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_ADTRpt use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_ADTRpt
     Friend Function CheckStr(ByVal value As Object) As String
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
@@ -15,8 +17,9 @@ Partial Class frm_ADTRpt
             Return ""
         End Function
     End Class
-    Friend Function CompInt(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function CompInt(ByVal value As Object, ByVal other As Object) As Boolean
+        ' The two values compared as text, ignoring case and surrounding spaces.
+        Return String.Equals(CStr(If(value, "")).Trim, CStr(If(other, "")).Trim, StringComparison.OrdinalIgnoreCase)
     End Function
     Friend Function ConvertYNTopOpt(ByVal arg1 As Object) As Object
         Return Nothing
@@ -64,7 +67,7 @@ Partial Class frm_ADTRpt
         Public Const col7_name As String = ""
     End Class
     Friend NotInheritable Class TWordUtilitySM
-        Public Const tbl_CorporateData As String = ""
+        Public Const tbl_CorporateData As String = "tbl_CorporateData"
         Public Const tbl_DataFill As String = ""
         Public Const tbl_InstrumentDataLookup As String = ""
         Public Const tbl_InstrumentTbl As String = ""

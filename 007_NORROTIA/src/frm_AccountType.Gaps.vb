@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_AccountType use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_AccountType
     Friend Const CERTIFICATE_ACCOUNTANT_TYPE As String = ""
     Friend CERTIFICATE_ASS As Object
@@ -35,6 +37,6 @@ Partial Class frm_AccountType
     Friend Const MSG_VNeedCertificateName As String = ""
     Friend Const MSG_VNeedSelectRecord As String = ""
     Friend Const MsgBoxApplication As String = ""
-    Friend Const TABLE_DESIGNATION As String = ""
+    Friend Const TABLE_DESIGNATION As String = "DESIGNATION"
     Friend WatchCertificateVideoName As Object
 End Class

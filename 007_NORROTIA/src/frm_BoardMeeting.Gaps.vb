@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_BoardMeeting use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_BoardMeeting
     Friend NotInheritable Class C_TABLE_NAME
         Public Const BoardMeetingDetail_Table As String = "BoardMeetingDetail_Table"
@@ -44,8 +46,10 @@ Partial Class frm_BoardMeeting
         Public Const VersionStr As String = ""
         Public Const str_MasterResolution As String = ""
     End Class
-    Friend Function MergeName(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object) As Object
-        Return Nothing
+    Friend Function MergeName(ByVal part1 As Object, ByVal part2 As Object, ByVal part3 As Object) As String
+        ' The name parts that are not empty, joined by single spaces.
+        Dim parts = New Object() {part1, part2, part3}.Where(Function(x) x IsNot Nothing AndAlso Not IsDBNull(x) AndAlso CStr(x).Trim.Length > 0).Select(Function(x) CStr(x).Trim)
+        Return String.Join(" ", parts)
     End Function
     Friend Function NullToBoolean(ByVal value As Object) As Boolean
         If value Is Nothing OrElse IsDBNull(value) Then Return False

@@ -1,6 +1,14 @@
 ' Members that the pieces of frm_CapitalStructure use and no piece declares, written from their callers.
 Partial Class frm_CapitalStructure
-    Friend Sub ExcelToFormControlLink(ParamArray args() As Object)
+    ' Stages one field of the grid for the save: the element name (the cell's Tag) with the amount
+    ' in the linked text member and the Id that member keeps in its Tag.
+    Friend Sub ExcelToFormControlLink(ByVal elName As String, ByVal box As Control)
+        bllObj.Data_CapStruct.Id = CInt(Val(NullToString(box.Tag)))
+        bllObj.Data_CapStruct.Amount = Val(box.Text.Replace(",", ""))
+        bllObj.Data_CapStruct.ElementName = elName
+        bllObj.Data_CapStruct.Fyear = FYear
+        bllObj.Data_CapStruct.FrmType = FormType
+        bllObj.AddCapStructList()
     End Sub
     Friend appMssg As Object
     Friend UltraTabPageControl2 As Object

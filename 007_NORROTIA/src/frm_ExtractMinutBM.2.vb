@@ -81,7 +81,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' </summary>
     Public Sub Sendoption()
         Dim EstbID As Object
-        Dim errHand As Object
+        Dim errHand As BrasatiaException.BrasatiaException
         Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         SetFormLayout(Me)
         EstbID = GetEstbID()
@@ -102,7 +102,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' </summary>
     Public Sub Sendoption(ByVal Id As Integer)
         Dim EstbID As Object
-        Dim errHand As Object
+        Dim errHand As BrasatiaException.BrasatiaException
         Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         SetFormLayout(Me)
         EstbID = GetEstbID()
@@ -170,7 +170,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' skips the insert.
     ''' </summary>
     Private Sub showTemp()
-        Dim errHand As Object
+        Dim errHand As BrasatiaException.BrasatiaException
         objWDBLL = New W23ACBLL.WordUtility_BLL
         Dim TempDs As DataSet
         Dim ResultRows() As DataRow
@@ -259,7 +259,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' GetBD_Data only when selectID passes the check.
     ''' </summary>
     Private Sub LoadMeetingDate() Handles btn_LoadMeeting.Click
-        Dim errHand As Object
+        Dim errHand As BrasatiaException.BrasatiaException
         Dim objBMW_BLL As W23ACBLL.BoardMeeting_Word_BLL
         dsMeet = New DataSet
         If selectID > A.j.re(691888) Then 'if Template exist

@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_ExtractMinutBM use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_ExtractMinutBM
     Friend Sub AddPatt()
     End Sub
@@ -42,7 +44,7 @@ Partial Class frm_ExtractMinutBM
     Friend COL_COMMON_DATA_TAG_TYPE1 As Object
     Friend Const COL_COMMON_DATA_TAG_VALUE As String = "TAG_VALUE"
     Friend Const COL_COMMON_DATA_Temp_ID As String = "Temp_ID"
-    Friend Const COL_SCHEDULE_GRD_MAS_IS_UNCHECK As String = ""
+    Friend Const COL_SCHEDULE_GRD_MAS_IS_UNCHECK As String = "SCHEDULE_GRD_MAS_IS_UNCHECK"
     Public columnHeader10 As System.Windows.Forms.ColumnHeader
     Public columnHeader11 As System.Windows.Forms.ColumnHeader
     Public columnHeader12 As System.Windows.Forms.ColumnHeader
@@ -103,11 +105,11 @@ Partial Class frm_ExtractMinutBM
     End Sub
     Friend Sub subShowDataForEdit()
     End Sub
-    Friend Const TABLE_COMMON_DATA As String = ""
-    Friend Const TABLE_COMMON_DATA1 As String = ""
-    Friend Const TABLE_SCHEDULE_DATA As String = ""
-    Friend Const TABLE_SCHEDULE_GRD_MAS As String = ""
-    Friend Const TABLE_SCHEDULE_MAS As String = ""
+    Friend Const TABLE_COMMON_DATA As String = "COMMON_DATA"
+    Friend Const TABLE_COMMON_DATA1 As String = "COMMON_DATA1"
+    Friend Const TABLE_SCHEDULE_DATA As String = "SCHEDULE_DATA"
+    Friend Const TABLE_SCHEDULE_GRD_MAS As String = "SCHEDULE_GRD_MAS"
+    Friend Const TABLE_SCHEDULE_MAS As String = "SCHEDULE_MAS"
     Friend Const vMasterSV As String = ""
     ' Message boxes carry the program name as their title.
     Friend ReadOnly Property vMsgCaption As String

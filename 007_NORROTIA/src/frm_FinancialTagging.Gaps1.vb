@@ -94,8 +94,9 @@ Partial Class frm_FinancialTagging
             Return CStr(args(0))
         End Function
     End Class
-    Friend Function GetChildNodeByName(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function GetChildNodeByName(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend NotInheritable Class gConst
         Public Shared Quote As Object
@@ -226,11 +227,13 @@ Partial Class frm_FinancialTagging
     Friend CF2_COL As Object
     Friend CF1_COL As Object
     Friend Integer_0 As Integer = 0
-    Friend Function get_SelectedRowNode(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function get_SelectedRowNode(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
-    Friend Function FindNodeNew(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function FindNodeNew(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Function get_SelectedRoleName(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -243,8 +246,9 @@ Partial Class frm_FinancialTagging
         If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
         Return Val(s)
     End Function
-    Friend Function AccessNodeFromHierarchy(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function AccessNodeFromHierarchy(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Function TakeNumberValue(ParamArray args() As Object) As Double
         ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
@@ -270,14 +274,16 @@ Partial Class frm_FinancialTagging
         If TypeOf value Is Date Then Return value
         Return Val(CStr(value).Replace(",", ""))
     End Function
-    Friend Function RefereceParentNode(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function RefereceParentNode(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Sub jbq(ParamArray args() As Object)
     End Sub
     Friend Col_ElementName4 As Object
-    Friend Function Get_NodeFromGuid(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function Get_NodeFromGuid(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Function fSignAmount_CSV(ParamArray args() As Object) As Double
         ' Number in a value: Nothing, DBNull and blank give 0; thousands separators are dropped and
@@ -298,8 +304,9 @@ Partial Class frm_FinancialTagging
     Friend Function FieldValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function FinancialTag_ExistRow(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function FinancialTag_ExistRow(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Function xmlNodeText(ParamArray args() As Object) As String
         ' Text of a value: Nothing and DBNull give "".
@@ -340,8 +347,9 @@ Partial Class frm_FinancialTagging
         If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
         Return Val(s)
     End Function
-    Friend Function GetNodeByElementName(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function GetNodeByElementName(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend Function ReturnEmptyStrIfNull1(ParamArray args() As Object) As String
         ' Text of a value: Nothing and DBNull give "".
@@ -1193,4 +1201,36 @@ Partial Class frm_FinancialTagging
             Return value
         End Function
     End Class
+End Class
+
+Partial Class frm_FinancialTagging
+    ' Searches every tree grid on the form (depth first, all levels) for the first node having a
+    ' cell whose trimmed text equals the trimmed key.
+    Private Function FindTreeNodeByCellText(ByVal parent As Control, ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        If key Is Nothing OrElse IsDBNull(key) Then Return Nothing
+        Dim wanted As String = CStr(key).Trim
+        If wanted = "" Then Return Nothing
+        For Each ctl As Control In parent.Controls
+            Dim grid As AdvancedDataGridView.TreeGridView = TryCast(ctl, AdvancedDataGridView.TreeGridView)
+            If grid IsNot Nothing Then
+                Dim found As AdvancedDataGridView.TreeGridNode = FindTreeNodeByCellText(grid.Nodes, wanted)
+                If found IsNot Nothing Then Return found
+            ElseIf ctl.HasChildren Then
+                Dim found As AdvancedDataGridView.TreeGridNode = FindTreeNodeByCellText(ctl, key)
+                If found IsNot Nothing Then Return found
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Function FindTreeNodeByCellText(ByVal nodes As AdvancedDataGridView.TreeGridNodeCollection, ByVal wanted As String) As AdvancedDataGridView.TreeGridNode
+        For Each node As AdvancedDataGridView.TreeGridNode In nodes
+            For Each cell As DataGridViewCell In node.Cells
+                If cell.Value IsNot Nothing AndAlso Not IsDBNull(cell.Value) AndAlso CStr(cell.Value).Trim = wanted Then Return node
+            Next
+            Dim found As AdvancedDataGridView.TreeGridNode = FindTreeNodeByCellText(node.Nodes, wanted)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
 End Class

@@ -353,4 +353,98 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private NotInheritable Class enumReportingFS
         Friend Const [SS] As Integer = 0
     End Class
+    Private FinaDividen_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private Furboardmeetingr_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private OtherCurrentGovernmentsales33_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private ProfitandLossCurrentperiod As AdvancedDataGridView.TreeGridNode
+    Private ProfitandLossStatement As AdvancedDataGridView.TreeGridNode
+    Private ProvisionTax_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private Row As AdvancedDataGridView.TreeGridNode
+    Private Row2 As AdvancedDataGridView.TreeGridNode
+    Private SumRow As AdvancedDataGridView.TreeGridNode
+    Private TempRow As AdvancedDataGridView.TreeGridNode
+    Private TemppdgvRow As AdvancedDataGridView.TreeGridNode
+    Private Transfer_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private aNode As AdvancedDataGridView.TreeGridNode
+    Private amountransfrom_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private as_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private auditCashTreeNode As AdvancedDataGridView.TreeGridNode
+    Private auditbalanceTreeNode As AdvancedDataGridView.TreeGridNode
+    Private auditprofitTreeNode As AdvancedDataGridView.TreeGridNode
+    Private boardmeetingbalanceTreeNode As AdvancedDataGridView.TreeGridNode
+    Private boardmeetingcashTreeNode As AdvancedDataGridView.TreeGridNode
+    Private boardmeetingprofitTreeNode As AdvancedDataGridView.TreeGridNode
+    Private ceobalanceTreeNode As AdvancedDataGridView.TreeGridNode
+    Private ceocashTreeNode As AdvancedDataGridView.TreeGridNode
+    Private ceoprofitTreeNode As AdvancedDataGridView.TreeGridNode
+    Private chilren_node As AdvancedDataGridView.TreeGridNode
+    Private columnResolution As AdvancedDataGridView.TreeGridColumn
+    Private debitNode As AdvancedDataGridView.TreeGridNode
+    Private dgn As AdvancedDataGridView.TreeGridNode
+    Private dgv1 As AdvancedDataGridView.TreeGridNode
+    Private dgv2 As AdvancedDataGridView.TreeGridNode
+    Private dgvrow As AdvancedDataGridView.TreeGridNode
+    Private divide_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private faminorTreeNode As AdvancedDataGridView.TreeGridNode
+    Private firstNode As AdvancedDataGridView.TreeGridNode
+    Private fun As AdvancedDataGridView.TreeGridNode
+    Private g As AdvancedDataGridView.TreeGridNode
+    Private g1 As AdvancedDataGridView.TreeGridNode
+    Private gr As AdvancedDataGridView.TreeGridNode
+    Private gstSettledAtOthers_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private mCAcashTreeNode As AdvancedDataGridView.TreeGridNode
+    Private mcabalanceTreeNode As AdvancedDataGridView.TreeGridNode
+    Private mcaprofitTreeNode As AdvancedDataGridView.TreeGridNode
+    Private nandn_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private otherdeductions_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private pdgvrow As AdvancedDataGridView.TreeGridNode
+    Private pdgvrow1 As AdvancedDataGridView.TreeGridNode
+    Private pdgvrow2 As AdvancedDataGridView.TreeGridNode
+    Private pdgvrow3 As AdvancedDataGridView.TreeGridNode
+    Private remainDetail_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private soa41_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private taxRecs_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private taxondividendTreeNode As AdvancedDataGridView.TreeGridNode
+    Private tn As AdvancedDataGridView.TreeGridNode
+    Private tn1 As AdvancedDataGridView.TreeGridNode
+    Private tn2 As AdvancedDataGridView.TreeGridNode
+    Private tn3 As AdvancedDataGridView.TreeGridNode
+    Private tn4 As AdvancedDataGridView.TreeGridNode
+    Private totalL As AdvancedDataGridView.TreeGridNode
+    Private totalS_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private total_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private totalaj_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private totalas_wf_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private totaltS_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private ts_TreeNode As AdvancedDataGridView.TreeGridNode
+    Private Const DgvAOCElementNameCol As Integer = 0
+    Private Const DgvAOCElementType As Integer = 0
+    Private Const DgvAOCACol As Integer = 0
+    Private Const DgvAOCCY As Integer = 0
+    Private Const DgvAOCPY As Integer = 0
+
+    ' A value shown in a currency cell as its amount (see ParseAmount).
+    Private Function ConvCurrency(ByVal value As Object) As Double
+        Return ParseAmount(value)
+    End Function
+    ' Category keys and their texts: values the code hides, plain stand-ins ("").
+    Private NotInheritable Class eStr
+        Friend Const [DefaultValue] As String = ""
+        Friend Const [KonsolBiayaKeuanganKonversi] As String = ""
+        Friend Const [KonsolEkuitasKonversiMatauangAsing] As String = ""
+        Friend Const [KonsolLabaRugiEntitasNonAsosiasiSebelumPajak] As String = ""
+        Friend Const [KonsolLabaRugiEntitasNonAsosiasiSesudahPajak] As String = ""
+        Friend Const [KonsolPendapatanKomprehensifLainNonAsosiasiBersihPajak] As String = ""
+        Friend Const [KonsolPendapatanKomprehensifLainNonAsosiasiSebelumPajak] As String = ""
+        Friend Const [Pa] As String = ""
+        Friend Const [Pb] As String = ""
+        Friend Const [Pc] As String = ""
+        Friend Const [Pd] As String = ""
+        Friend Const [Pe] As String = ""
+        Friend Const [Pf] As String = ""
+        Friend Const [Pg] As String = ""
+        Friend Shared Function Rr(ByVal key As String) As String
+            Return ""
+        End Function
+    End Class
 End Class

@@ -30,11 +30,13 @@ Partial Class frm_Form17
     Private Function GetLookupTextEx(ByVal p1 As Object) As Object
         Return Nothing
     End Function
+    ' Message texts by id are values the code hides: a plain stand-in that returns "".
     Private Function GetSystemMessage(ByVal p1 As Object) As Object
-        Return Nothing
+        Return ""
     End Function
+    ' Message texts by id are values the code hides: a plain stand-in that returns "".
     Private Function GetTitleMsg(ByVal p1 As Object) As Object
-        Return Nothing
+        Return ""
     End Function
     Private Sub InitForm()
     End Sub

@@ -274,3 +274,9 @@ Partial Class frm_Form18
         hqCombo(lbx, cmb)
     End Sub
 End Class
+Partial Class frm_Form18
+    ' The save button's SaveData is the save routine hqe.
+    Private Sub SaveData()
+        hqe()
+    End Sub
+End Class

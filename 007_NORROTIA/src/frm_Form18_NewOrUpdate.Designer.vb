@@ -177,8 +177,6 @@ Partial Class frm_Form18_NewOrUpdate
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
         Me.ID = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
-        Me.VB6 = New WebControl.WebCombo()
-        Me.Controls.Add(Me.VB6)
         Me.ResumeLayout(False)
 
     End Sub
@@ -193,5 +191,4 @@ Partial Class frm_Form18_NewOrUpdate
     Friend WithEvents btn_update As System.Windows.Forms.Button
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents VB6 As WebControl.WebCombo
 End Class

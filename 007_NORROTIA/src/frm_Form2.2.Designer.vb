@@ -1461,7 +1461,7 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.txt_Form2_Cash_EqShrWithDiffRights6)
         Me.txt_Form2_Cash_Debentures6 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_Form2_Cash_Debentures6)
-        Me.lsvNonCash = New WebControl.WebCombo()
+        Me.lsvNonCash = New System.Windows.Forms.ListView()
         Me.Controls.Add(Me.lsvNonCash)
         Me.ResumeLayout(False)
     End Sub
@@ -1649,5 +1649,5 @@ Partial Public Class frm_Form2
     Friend WithEvents txt_Form2_Cash_EqShrWithoutDiffRights6 As WebControl.WebTextBox
     Friend WithEvents txt_Form2_Cash_EqShrWithDiffRights6 As WebControl.WebTextBox
     Friend WithEvents txt_Form2_Cash_Debentures6 As WebControl.WebTextBox
-    Friend WithEvents lsvNonCash As WebControl.WebCombo
+    Friend WithEvents lsvNonCash As System.Windows.Forms.ListView
 End Class

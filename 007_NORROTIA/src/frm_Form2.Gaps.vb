@@ -47,7 +47,7 @@ Partial Class frm_Form2
     Friend __n7a4f21b2c6b9c69afb76b227 As Object
     Friend Form2_BLLMgr As W23ACBLL.Form2_BLL
     Friend DESIGNATION_DTLS_TABLE As Object
-    Friend LBL_APP_TITLE As New Label
+    Friend LBL_APP_TITLE As Object
     Friend Function getValueFromMRM(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
@@ -175,4 +175,16 @@ Partial Class frm_Form2
     Friend _vvs As Object
     Friend _CASHNO As Object
     Friend CompID As Object
+End Class
+
+Partial Class frm_Form2
+    ' The three-string kuw: the display text of a looked-up row, its non-blank parts joined by
+    ' single spaces.
+    Private Function kuw(ByVal first As String, ByVal second As String, ByVal third As String) As String
+        Dim parts As New List(Of String)
+        For Each part As String In New String() {first, second, third}
+            If part IsNot Nothing AndAlso part.Trim <> "" Then parts.Add(part.Trim)
+        Next
+        Return String.Join(" ", parts)
+    End Function
 End Class

@@ -109,4 +109,24 @@ Partial Public Class frm_Form23
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
+    Friend WithEvents ctr_MasterCheck As New CheckBox
+    Friend WithEvents ctr_MasterCheck2 As New CheckBox
+
+    ' The null check the form calls through MainUtilHelper: WebControlCS.UtilHelper's (joined).
+    Private NotInheritable Class MainUtilHelper
+        Friend NotInheritable Class MainUtilHelper
+            Friend Shared Function CheckNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+                Return WebControlCS.UtilHelper.CheckNull(value, defaultValue)
+            End Function
+            ' Stored text with its HTML character codes turned back into characters.
+            Friend Shared Function ChangeHTMlCode(ByVal value As Object) As String
+                Return System.Net.WebUtility.HtmlDecode(WebControlCS.UtilHelper.ToStr(value))
+            End Function
+        End Class
+    End Class
+
+    ' Message texts by key: values the code hides, plain stand-in ("").
+    Private Function j1(ByVal key As String) As String
+        Return ""
+    End Function
 End Class

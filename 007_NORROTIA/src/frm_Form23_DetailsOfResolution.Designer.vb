@@ -887,8 +887,6 @@ Partial Class frm_Form23_DetailsOfResolution
         Me.grpBox_AuthPassingReso.PerformLayout()
         Me.grpBox_TypeOfReso.ResumeLayout(False)
         Me.grpBox_TypeOfReso.PerformLayout()
-        Me.modGeneral = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.modGeneral)
         Me.ResumeLayout(False)
 
     End Sub
@@ -941,5 +939,4 @@ Partial Class frm_Form23_DetailsOfResolution
     Friend WithEvents lbl_Reso_SectionNum_1956 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents grp_postalresolution As System.Windows.Forms.GroupBox
-    Friend WithEvents modGeneral As WebControl.WebTextBox
 End Class

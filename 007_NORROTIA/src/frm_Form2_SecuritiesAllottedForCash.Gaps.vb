@@ -27,8 +27,9 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
     End Sub
     Private Sub FillxviceCashClass()
     End Sub
+    ' Message texts by id are values the code hides: a plain stand-in that returns "".
     Private Function GetLocalResourceObject(ByVal p1 As Object) As Object
-        Return Nothing
+        Return ""
     End Function
     Private Sub SetDoubleBuffered()
     End Sub

@@ -24,8 +24,9 @@ Partial Class frm_Form32
         Public Shared Information10 As Object
         Public Shared Exe0002 As Object
     End Class
+    ' Message texts by id are values the code hides: a plain stand-in that returns "".
     Private Function ErrorMsg(ByVal p1 As Object) As Object
-        Return Nothing
+        Return ""
     End Function
     Private FRS_Date As Object
     Private Sub Form32_AddDirsList()
@@ -151,4 +152,10 @@ Partial Class frm_Form32
 End Class
 Partial Class frm_Form32
     Private Delegate Sub LoadDataDelegate()
+End Class
+Partial Class frm_Form32
+    ' The designer procedure of this form is bgh.
+    Private Sub InitializeComponent()
+        bgh()
+    End Sub
 End Class

@@ -106,8 +106,8 @@ Partial Class frm_Form8
     Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
     Friend WithEvents Rdo_Name7And5_Detail As WebControl.WebCheckBox
     Friend WithEvents rdo_Name7And17_TanAsasBaroYes As WebControl.WebRadioButton
-    Friend WithEvents Rdo_Name7And5_DetailYes As WebControl.WebCheckBox
-    Friend WithEvents Rdo_Name7And5_DetailNo As WebControl.WebCheckBox
+    Friend WithEvents Rdo_Name7And5_DetailYes As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdo_Name7And5_DetailNo As System.Windows.Forms.RadioButton
     Friend WithEvents rdo_Name7And17_TahAmArzBeRial As WebControl.WebRadioButton
     Friend WithEvents btn_Name7And17_Delete As System.Windows.Forms.Button
     Friend WithEvents btn_Name7And21_Delete As System.Windows.Forms.Button
@@ -1657,9 +1657,9 @@ Partial Class frm_Form8
         Me.Controls.Add(Me.Rdo_Name7And5_Detail)
         Me.rdo_Name7And17_TanAsasBaroYes = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rdo_Name7And17_TanAsasBaroYes)
-        Me.Rdo_Name7And5_DetailYes = New WebControl.WebCheckBox()
+        Me.Rdo_Name7And5_DetailYes = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.Rdo_Name7And5_DetailYes)
-        Me.Rdo_Name7And5_DetailNo = New WebControl.WebCheckBox()
+        Me.Rdo_Name7And5_DetailNo = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.Rdo_Name7And5_DetailNo)
         Me.rdo_Name7And17_TahAmArzBeRial = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rdo_Name7And17_TahAmArzBeRial)
@@ -2240,8 +2240,6 @@ Partial Class frm_Form8
         Me.Controls.Add(Me.co_kc_1_2_2_1_5_y2)
         Me.dg2 = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.dg2)
-        Me.ReadNullValues = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ReadNullValues)
         Me.txtNameofChargeholderforADD = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtNameofChargeholderforADD)
         Me.txtAddFormAddLine1Modify = New WebControl.WebTextBox()
@@ -2445,7 +2443,6 @@ Partial Class frm_Form8
     Friend WithEvents co_kc_1_2_2_1_5_y1 As WebControl.WebTextBox
     Friend WithEvents co_kc_1_2_2_1_5_y2 As WebControl.WebTextBox
     Friend WithEvents dg2 As System.Windows.Forms.DataGridView
-    Friend WithEvents ReadNullValues As WebControl.WebTextBox
     Friend WithEvents txtNameofChargeholderforADD As WebControl.WebTextBox
     Friend WithEvents txtAddFormAddLine1Modify As WebControl.WebTextBox
     Friend WithEvents txtAddFormAddLine2Modify As WebControl.WebTextBox

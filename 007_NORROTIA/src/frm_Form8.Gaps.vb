@@ -294,3 +294,14 @@ Partial Class frm_Form8
         dgz(Nothing, EventArgs.Empty)
     End Sub
 End Class
+
+Partial Class frm_Form8
+    ' Reads stored values that may be empty.
+    Friend NotInheritable Class ReadNullValues
+        ' Text of a stored value: Nothing and DBNull give "".
+        Public Overloads Shared Function ToString(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return CStr(value)
+        End Function
+    End Class
+End Class

@@ -42,4 +42,39 @@ Partial Public Class frm_FormGNL2
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
         Return value.ToString
     End Function
+    Friend WithEvents dtpDataComp1 As New DateTimePicker
+    Friend WithEvents dtpDataComp2 As New DateTimePicker
+    Friend WithEvents dtpDataComp3 As New DateTimePicker
+    Friend WithEvents dtpDataComp4 As New DateTimePicker
+    Friend WithEvents dtpDataComp5 As New DateTimePicker
+    Friend WithEvents lblDData_inputDt1 As New Label
+    Friend WithEvents lblDData_inputDt2 As New Label
+    Friend WithEvents lblDataApprovazione As New Label
+    Friend WithEvents lblDataChiusura As New Label
+    Friend WithEvents lblDataComp1 As New Label
+    Friend WithEvents lblDataComp2 As New Label
+    Friend WithEvents lblDataComp3 As New Label
+    Friend WithEvents lblDataComp4 As New Label
+    Friend WithEvents lblDataComp5 As New Label
+    Friend WithEvents lblDataDeposito As New Label
+    Friend WithEvents lblDataFirma As New Label
+    Friend WithEvents lblDproc As New Label
+    Friend WithEvents lblNomeRap As New Label
+    Friend WithEvents lblRscodfisc As New Label
+    Friend WithEvents lblRscodfiscComp As New Label
+    Friend WithEvents lblRscodpiva As New Label
+    Friend WithEvents lblRscodpivaComp As New Label
+    Friend WithEvents lblRsrfcann As New Label
+    Friend WithEvents lblStatoRap As New Label
+    Friend WithEvents tbxRscodfiscComp As New TextBox
+    Friend WithEvents tbxRscodpivaComp As New TextBox
+
+    ' The program title that message boxes show (the shared AppTitle).
+    Private NotInheritable Class frm_ACmain
+        Friend Shared ReadOnly Property AppTitle As String
+            Get
+                Return Global.NORROTIA.AppTitle
+            End Get
+        End Property
+    End Class
 End Class

@@ -1,10 +1,16 @@
 ' Members that the pieces of frm_FormGNL2_NewOrUpdate use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_FormGNL2_NewOrUpdate
-    Friend Function CmpDt(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+    Friend Function CmpDt(ByVal value As Object, ByVal limit As Object) As Boolean
+        ' True when the value is a date after the limit.
+        If value Is Nothing OrElse IsDBNull(value) OrElse Not IsDate(value) Then Return False
+        Return CDate(value) > CDate(limit)
     End Function
-    Friend Function CtoO(ByVal arg1 As Object) As Object
-        Return Nothing
+    Friend Function CtoO(ByVal value As Object) As Object
+        ' A database value as an object: null becomes Nothing.
+        If IsDBNull(value) Then Return Nothing
+        Return value
     End Function
     Friend Sub LvWdCleaner(ByVal arg1 As Object)
     End Sub

@@ -47,35 +47,35 @@ Partial Public Class frm_GenerateXml
     Private Const cons_Yes As String = ""
     Private Const Update_GridValidation As String = ""
     Private Const ModuleID As String = ""
-    Private Const IsCompanyAddressSame As String = ""
-    Private Const addfield As String = ""
+    Friend WithEvents IsCompanyAddressSame As New Label
+    Friend WithEvents addfield As New Label
     Private Const addfieldtxt As String = ""
-    Private Const DESC_P_B As String = ""
+    Friend WithEvents DESC_P_B As New Label
     Private Const DESC_P_Btxt As String = ""
-    Private Const Is_Audited As String = ""
+    Friend WithEvents Is_Audited As New Label
     Private Const CurrentReportID As String = ""
-    Private Const NodalOfficerName As String = ""
+    Friend WithEvents NodalOfficerName As New Label
     Private Const NodalOfficerNametxt As String = ""
-    Private Const NodalOfficerDesignation As String = ""
+    Friend WithEvents NodalOfficerDesignation As New Label
     Private Const NodalOfficerDesignationtxt As String = ""
-    Private Const TelNo As Integer = 0
+    Friend WithEvents TelNo As New Label
     Private Const TelNotxt As String = ""
     Private Const NameAddresstxt As String = ""
-    Private Const NodalOfficerEmail As String = ""
+    Friend WithEvents NodalOfficerEmail As New Label
     Private Const NodalOfficerEmailtxt As String = ""
-    Private Const PrincipalBusiness As String = ""
+    Friend WithEvents PrincipalBusiness As New Label
     Private Const PrincipalBusinesstxt As String = ""
-    Private Const PrincipalOffice As String = ""
+    Friend WithEvents PrincipalOffice As New Label
     Private Const PrincipalOfficetxt As String = ""
-    Private Const CompanyAddress As String = ""
+    Friend WithEvents CompanyAddress As New Label
     Private Const CompanyAddresstxt As String = ""
-    Private Const AddressofOfficefilingtheForm As String = ""
+    Friend WithEvents AddressofOfficefilingtheForm As New Label
     Private Const AddressofOfficefilingtheFormtxt As String = ""
-    Private Const AuditorsName As String = ""
+    Friend WithEvents AuditorsName As New Label
     Private Const AuditorsNametxt As String = ""
-    Private Const AuditorsAddress As String = ""
+    Friend WithEvents AuditorsAddress As New Label
     Private Const AuditorsAddresstxt As String = ""
-    Private Const NameDSC As String = ""
+    Friend WithEvents NameDSC As New Label
     Private Const NameDSCtxt As String = ""
     Private Const PanOfDSC As String = ""
     Friend WithEvents PanOfDSCtxt As New TextBox
@@ -87,7 +87,7 @@ Partial Public Class frm_GenerateXml
     Friend WithEvents SerialNotxt As New TextBox
     Private Const CertificateFilePath As String = ""
     Friend WithEvents CertificateFilePathtxt As New TextBox
-    Private Const VerificationCode As String = ""
+    Friend WithEvents VerificationCode As New Label
     Private Const VerificationCodetxt As String = ""
     Private Const Udin As String = ""
     Friend WithEvents Udintxt As New TextBox
@@ -101,21 +101,21 @@ Partial Public Class frm_GenerateXml
     Friend WithEvents DirectorECompanytxt As New TextBox
     Private Const CompAddDirectorECompany As String = ""
     Friend WithEvents CompAddDirectorECompanytxt As New TextBox
-    Private Const Frm_Date As String = ""
+    Friend WithEvents Frm_Date As New Label
     Private Const Frm_DateDateTimePicker As String = ""
-    Private Const To_Date As String = ""
+    Friend WithEvents To_Date As New Label
     Private Const To_DateDateTimePicker As String = ""
-    Private Const BSDate As String = ""
+    Friend WithEvents BSDate As New Label
     Private Const BSDateDateTimePicker As String = ""
-    Private Const Caption As String = ""
+    Friend WithEvents Caption As New Label
     Private Const Captiontxt As String = ""
-    Private Const Periods_Covered As String = ""
+    Friend WithEvents Periods_Covered As New Label
     Private Const Periods_Coveredtxt As String = ""
-    Private Const TxtAmountRounding As String = ""
-    Private Const TxtAmountRoundingtxt As String = ""
-    Private Const PlaceofSigning As String = ""
+    Friend WithEvents TxtAmountRounding As New Label
+    Friend WithEvents TxtAmountRoundingtxt As New TextBox
+    Friend WithEvents PlaceofSigning As New Label
     Private Const PlaceofSignTxt As String = ""
-    Private Const DateofSigning As String = ""
+    Friend WithEvents DateofSigning As New Label
     Private Const DateofSigntxt As String = ""
     Friend WithEvents tbpgTaxonomyDetails As New TabPage
     Friend WithEvents tbpgCGPrinciple As New TabPage

@@ -20,7 +20,7 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents __n3ff9292ba5f21031dff50cc2 As New TextBox
     Friend WithEvents __n421dd6c30feb9149b349ae67 As New TextBox
     Friend WithEvents __n47f844a39ac23142445523cb As New TextBox
-    Friend WithEvents __n49958ca2e72a5dc877c0fa9f As New TextBox
+    Friend WithEvents __n49958ca2e72a5dc877c0fa9f As New WebControl.WebCombo
     Friend WithEvents __n4a095b18e3bbcbddb68389e0 As New TextBox
     Friend WithEvents __n4a35ad75f928b2364bae7003 As New TextBox
     Friend WithEvents __n4e354948009000152409650b As New TextBox
@@ -33,7 +33,7 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents __n5ea6d85d0fbe5fe428c0ac09 As New TextBox
     Friend WithEvents __n5ed9f33e4b004682e03bed14 As New TextBox
     Friend WithEvents __n662bb6846ad57116d123d130 As New TextBox
-    Friend WithEvents __n678feb3f747a2d2f550e9442 As New TextBox
+    Friend WithEvents __n678feb3f747a2d2f550e9442 As New WebControl.WebCombo
     Friend WithEvents __n67df21b268fabeed13b2f2e4 As New TextBox
     Friend WithEvents __n690ba5b8a42559f61d848e99 As New TextBox
     Friend WithEvents __n6cd1a1a840a03e7e590161f9 As New TextBox
@@ -54,7 +54,7 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents __na8e774a529ecac8cd402f402 As New TextBox
     Friend WithEvents __naa885d1d2fc9879a4af1d726 As New TextBox
     Friend WithEvents __nae73cbf5ed35a09a919057d9 As New TextBox
-    Friend WithEvents __nbc5959f43bc6e47175374b67 As New TextBox
+    Friend WithEvents __nbc5959f43bc6e47175374b67 As New WebControl.WebCombo
     Friend WithEvents __nbd6e29718aa3b7dd0d1df56c As New TextBox
     Friend WithEvents __nc2af9027bdd4ca217729bb92 As New TextBox
     Friend WithEvents __nc745bff5807b8395268c224c As New TextBox
@@ -67,12 +67,12 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents __nd10c8375d0a88efd1bb0fa1a As New TextBox
     Friend WithEvents __nd68f7bf845d67f3870c38017 As New TextBox
     Friend WithEvents __ndffc5883aeb580c84ea339b2 As New TextBox
-    Friend WithEvents __necabcf9456f655b8133caeb0 As New TextBox
+    Friend WithEvents __necabcf9456f655b8133caeb0 As New Label
     Friend WithEvents __ned84881810218c8698a054fd As New TextBox
     Friend WithEvents __nee3747da99ef96634d147b4b As New TextBox
     Friend WithEvents __nf0f639189843668f480629df As New TextBox
     Friend WithEvents __nf54b6bd467e5893e66a69e5e As New TextBox
     Friend WithEvents __nf700d2c90e33a34b079f7004 As New TextBox
-    Friend WithEvents __nfbc5bc32805d29f815000497 As New TextBox
-    Friend WithEvents __nfd43c46a32827174ded67c66 As New TextBox
+    Friend WithEvents __nfbc5bc32805d29f815000497 As New Label
+    Friend WithEvents __nfd43c46a32827174ded67c66 As New Label
 End Class

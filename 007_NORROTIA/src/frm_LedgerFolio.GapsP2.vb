@@ -93,4 +93,14 @@ Partial Public Class frm_LedgerFolio
     Private Const IncDecFieldName As String = ""
     Private Const IncDecQtyFieldName As String = ""
     Private Const subt As String = ""
+
+    ' The company whose registers are read (the BLL lists take the company id): namespace A's
+    ' current company (joined).
+    Private NotInheritable Class objGUserList
+        Friend Shared ReadOnly Property CompanyFinYearID As Integer
+            Get
+                Return Global.A.dy.vvs
+            End Get
+        End Property
+    End Class
 End Class

@@ -10,8 +10,9 @@ Partial Class frm_ShareAllotment
         Return System.Net.WebUtility.HtmlEncode(CStr(If(p1, "")))
     End Function
     Private FLOAT_TYPE_0 As Object
+    ' Message texts by id are values the code hides: a plain stand-in that returns "".
     Private Function GetMessageText(ByVal p1 As Object) As Object
-        Return Nothing
+        Return ""
     End Function
     Private INT_TYPE_0 As Object
     Private Sub LoadAllotment(ByVal p1 As Object)

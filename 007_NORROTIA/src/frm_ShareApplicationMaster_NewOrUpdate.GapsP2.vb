@@ -7,4 +7,10 @@ Partial Public Class frm_ShareApplicationMaster_NewOrUpdate
     Private Const ProjectSetting As String = ""
     Private Const getCompMasId As String = ""
     Private Const m_Union As String = ""
+
+    ' A database value as text; "" for a null.
+    Private Function getStr(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return value.ToString
+    End Function
 End Class

@@ -1,6 +1,7 @@
 ' Members that frm_ShareCapital uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class frm_ShareCapital
     Private formType As Object
     Private Const AmtStyle As String = ""
@@ -27,4 +28,11 @@ Partial Public Class frm_ShareCapital
         If text = "" OrElse Not IsNumeric(text) Then Return 0
         Return CDbl(text)
     End Function
+    Friend WithEvents txtExtraAmount As New TextBox
+    Friend WithEvents m_OTHERRESERVESTextBox As New TextBox
+    Friend WithEvents m_totalamtCapitalReserveforAmalgamationTextBox As New TextBox
+    Friend WithEvents m_totalamtPremiumTextBox As New TextBox
+    Friend WithEvents m_totalamtReserveforTreasuryHeldasTreasurySharesTextBox As New TextBox
+    Friend WithEvents m_totalamtShareRedemptionReserveTextBox As New TextBox
+    Friend WithEvents m_totalamtTotalTextBox As New TextBox
 End Class

@@ -2,7 +2,13 @@
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 Partial Public Class frm_ShareIncreaseDecrease
-    Private Const toAccessAuth As String = ""
+    ' The company whose capital is listed (GetDataList takes the company id): namespace A's
+    ' current company (joined).
+    Private ReadOnly Property toAccessAuth As Integer
+        Get
+            Return Global.A.dy.vvs
+        End Get
+    End Property
     Private Const toMsgBoxHeader As String = ""
     Private NotInheritable Class Declaration
         Friend Const [AuthoirsedCapitalAuthMaster] As String = ""

@@ -175,7 +175,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' </summary>
     Private Sub cmb_voucherNoSelectedIndexChanged()
         Dim gdtGetPaghanDetail As Object
-        Dim oErrorHandler As Object
+        Dim oErrorHandler As BrasatiaException.BrasatiaException
         Dim objShareAllotment_MBP1_BLL As ShareAllotment_MBP1_BLL
         oErrorHandler = BrasatiaException.BrasatiaException.getNewObject()
         objShareAllotment_MBP1_BLL = New ShareAllotment_MBP1_BLL()

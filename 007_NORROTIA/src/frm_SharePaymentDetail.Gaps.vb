@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_SharePaymentDetail use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_SharePaymentDetail
     Friend Sub __fillAllotmentStatusGrid(ByVal arg1 As Object)
     End Sub
@@ -34,7 +36,7 @@ Partial Class frm_SharePaymentDetail
         Public Const gc_sc_NewShareCapital As String = ""
     End Class
     Friend NotInheritable Class clsConst
-        Public Const blankNumber As String = ""
+        Public Const blankNumber As String = "blankNumber"
         Public Const dbtf_Applicant_AllotmentStatus_Acquire_Asset_Trade_Debt As String = ""
         Public Const dbtf_Applicant_AllotmentStatus_Acquire_Asset_Trade_Debt_No As String = ""
         Public Const dbtf_Applicant_AllotmentStatus_AllotmentStatus As String = ""
@@ -160,7 +162,8 @@ Partial Class frm_SharePaymentDetail
     End Sub
     Friend Sub Load_VoucherWholeData(ByVal arg1 As Object)
     End Sub
-    Friend Function MsgText(ByVal arg1 As Object) As String
+    Friend Function MsgText(ByVal id As Object) As String
+        ' Hidden-value text lookup: plain stand-in, gives "" for every id.
         Return ""
     End Function
     Friend Const New_Fixed_TotalDueAmount As String = ""
@@ -209,7 +212,7 @@ Partial Class frm_SharePaymentDetail
     Friend Sub ShowTabPage(ByVal arg1 As Object)
     End Sub
     Friend sm_CoopId As Object
-    Friend Const TABLE_LIST_OF_ALTERNATIVE As String = ""
+    Friend Const TABLE_LIST_OF_ALTERNATIVE As String = "LIST_OF_ALTERNATIVE"
     Friend Const TBLRCPT3 As String = ""
     Friend TBLRCPT3_amount As Object
     Friend Const TBLRCPT3_category As String = ""

@@ -1,8 +1,10 @@
 ' Members that the pieces of frm_issuedcaptial use and no piece declares, written from their callers.
+' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
+' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_issuedcaptial
     Friend NotInheritable Class ACTGLOBAL
         Public Const AddFix As String = ""
-        Public Const AuthcapitalShares As String = ""
+        Public Const AuthcapitalShares As String = "AuthcapitalShares"
         Public Const C1_flag As String = ""
         Public Const FlagAddinShrCapital As String = ""
         Public Const FlagClose As String = ""
@@ -25,9 +27,9 @@ Partial Class frm_issuedcaptial
         Public Const shrAllotpremium As String = ""
     End Class
     Friend Const C_LOCKED_FLAG As String = ""
-    Friend Const C_TABLE_WP_COMBO_LIST As String = ""
-    Friend Const C_WP_COMP_NAME As String = ""
-    Friend Const C_WP_DATA_INDEX As String = ""
+    Friend Const C_TABLE_WP_COMBO_LIST As String = "TABLE_WP_COMBO_LIST"
+    Friend Const C_WP_COMP_NAME As String = "WP_COMP_NAME"
+    Friend Const C_WP_DATA_INDEX As String = "WP_DATA_INDEX"
     Friend C_WP_LOCKED_NO As Object
     Friend C_WP_LOCKED_YES As Object
     Friend NotInheritable Class clsRES_02_WPDataCS

@@ -4,4 +4,5 @@
 Partial Public Class princhg
     Private Const gstrSaveFilepath As String = ""
     Private Const gstrclient As String = ""
+    Private fileSign As System.Windows.Forms.DialogResult
 End Class

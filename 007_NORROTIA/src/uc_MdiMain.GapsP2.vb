@@ -1,6 +1,7 @@
 ' Members that uc_MdiMain uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class uc_MdiMain
     Private Const CompanyTypeCompany As String = ""
     Private Const ContextMenuStrip14 As String = ""
@@ -87,4 +88,5 @@ Partial Public Class uc_MdiMain
             End Class
         End Class
     End Class
+    Friend WithEvents ContextMenuStrip20 As New ContextMenuStrip
 End Class
