@@ -149,9 +149,9 @@ Partial Public Class ClsdirReport
         Friend Const [tabTranxUnits] As String = ""
     End Class
 
-    ' A report value as text; "" for a null.
-    Private Function fn_ChkObjectForClient(ByVal value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+    ' A report value as text; the default ("" unless given) for a null.
+    Private Function fn_ChkObjectForClient(ByVal value As Object, Optional ByVal defaultValue As String = "") As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value.ToString
     End Function
 

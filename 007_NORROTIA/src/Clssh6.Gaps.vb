@@ -22,23 +22,23 @@ Partial Class Clssh6
     Friend CONST_InvoiceType_Wait_name As Object
     Friend NotInheritable Class CONST_sh6_Invoice
         Public Const CONST_did As String = "CONST_did"
-        Public Const CONST_dinvdate As String = ""
+        Public Const CONST_dinvdate As String = "CONST_dinvdate"
     End Class
     Friend CONST_sh6_Sunmary As Object
     Friend NotInheritable Class CONST_sh6_TrustPayment
         Public Const CONST_Bank_Name As String = "CONST_Bank_Name"
-        Public Const CONST_Trace_Code1 As String = ""
-        Public Const CONST_dAname_Note As String = ""
-        Public Const CONST_dFile_NoITEM As String = ""
-        Public Const CONST_dammount As String = ""
-        Public Const CONST_dcostclas1 As String = ""
-        Public Const CONST_ddbtd As String = ""
-        Public Const CONST_ddepositor As String = ""
-        Public Const CONST_dform_m As String = ""
-        Public Const CONST_dmemo As String = ""
-        Public Const CONST_dtrustpay As String = ""
-        Public Const CONST_dyn_amount As String = ""
-        Public Const CONST_sum As String = ""
+        Public Const CONST_Trace_Code1 As String = "CONST_Trace_Code1"
+        Public Const CONST_dAname_Note As String = "CONST_dAname_Note"
+        Public Const CONST_dFile_NoITEM As String = "CONST_dFile_NoITEM"
+        Public Const CONST_dammount As String = "CONST_dammount"
+        Public Const CONST_dcostclas1 As String = "CONST_dcostclas1"
+        Public Const CONST_ddbtd As String = "CONST_ddbtd"
+        Public Const CONST_ddepositor As String = "CONST_ddepositor"
+        Public Const CONST_dform_m As String = "CONST_dform_m"
+        Public Const CONST_dmemo As String = "CONST_dmemo"
+        Public Const CONST_dtrustpay As String = "CONST_dtrustpay"
+        Public Const CONST_dyn_amount As String = "CONST_dyn_amount"
+        Public Const CONST_sum As String = "CONST_sum"
     End Class
     Friend CONST_sh6_TrustPayment_Name As Object
     Friend Sub Dom2Rtf(ByVal arg1 As Object, ByVal arg2 As Object)

@@ -17,8 +17,8 @@ Partial Public Class FrmMBP_3Excel
     Private Const c_save_templates_pat As String = ""
 
     ' A sheet cell's value: code "N" gives a number (0 for a blank or no number), any other code
-    ' the text ("" for a blank).
-    Private Function NumObZero(ByVal value As Object, ByVal type As String) As Object
+    ' (or none) the text ("" for a blank).
+    Private Function NumObZero(ByVal value As Object, Optional ByVal type As String = "") As Object
         Dim isNull As Boolean = value Is Nothing OrElse IsDBNull(value)
         If type = "N" Then
             If isNull OrElse Not IsNumeric(value) Then Return 0

@@ -7,8 +7,8 @@ Partial Class Frm_Period
             Return ""
         End Function
     End Class
-    Friend Const ID As String = ""
-    Friend Const Data As String = ""
+    Friend Const ID As String = "ID"
+    Friend Const Data As String = "Data"
     Friend Const NumberField As String = ""
     Friend Const ReportData As String = ""
     Friend Const txt_117 As String = ""

@@ -45,7 +45,7 @@ Partial Class Frm_genrateMGT7
     Friend DemoMode As Object
     Friend NotInheritable Class dN
         Public Const Dt1 As String = "Dt1"
-        Public Const fld3 As String = ""
+        Public Const fld3 As String = "fld3"
     End Class
     Public ewr As Object
     Friend ewv As Object
@@ -207,11 +207,11 @@ Partial Class Frm_genrateMGT7
     Friend Const TBL_CHANGECAPITAL As String = "CHANGECAPITAL"
     Friend NotInheritable Class tn
         Public Const fld188 As String = "fld188"
-        Public Const fld39 As String = ""
-        Public Const fld48 As String = ""
-        Public Const fld49 As String = ""
-        Public Const fld65 As String = ""
-        Public Const tname70 As String = ""
+        Public Const fld39 As String = "fld39"
+        Public Const fld48 As String = "fld48"
+        Public Const fld49 As String = "fld49"
+        Public Const fld65 As String = "fld65"
+        Public Const tname70 As String = "tname70"
     End Class
     Friend Sub UpdateCombo(ByVal arg1 As Object, ByVal arg2 As Object)
     End Sub

@@ -40,7 +40,7 @@ Partial Public Class ImportNewPdf
                     ' written back with FlagN1 set to c_L2 before the new figure is added.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     ' The ID must go back to 0 before the new record is added. Without this reset,
@@ -61,7 +61,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId(CStr(NullToValue(ro(c_ElementAlias), "")), FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -88,7 +88,7 @@ Partial Public Class ImportNewPdf
                     ' whose Amount is a sum of GetFieldValue lookups.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -106,7 +106,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId("TotalEquity", FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -128,7 +128,7 @@ Partial Public Class ImportNewPdf
                     ' TotalEquity keys and adds two more.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -145,7 +145,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId("TotalEquityLiabilities", FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -164,7 +164,7 @@ Partial Public Class ImportNewPdf
                     ' passed to GetFieldValue exactly as written.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -182,7 +182,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId("NetProfitLossForPeriod", FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     '' ''Part of NetProfitLossForPeriod End 
@@ -201,7 +201,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId("ProfitLossFromOperations", FinancialYr, 0)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -221,7 +221,7 @@ Partial Public Class ImportNewPdf
                     ' pairs.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -238,7 +238,7 @@ Partial Public Class ImportNewPdf
                     ' keyed on FinancialYrPrv and FinancialYrPrvFlg.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     ' ''Part TaxExpence End 
@@ -256,7 +256,7 @@ Partial Public Class ImportNewPdf
                     ' same lookup and re-add steps.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -270,7 +270,7 @@ Partial Public Class ImportNewPdf
                     lsTagRecordId = GetTagDataRecordId("TotalOtherComprehensiveIncome", FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     ' ''Part TotalOtherComprehensiveIncome End
@@ -288,7 +288,7 @@ Partial Public Class ImportNewPdf
                     ' for the current year only, from four keys.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -308,7 +308,7 @@ Partial Public Class ImportNewPdf
                     ' keys.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -325,7 +325,7 @@ Partial Public Class ImportNewPdf
                     ' re-added before the new previous-year figure is written.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     '' ''Part Depreciation End 
@@ -347,7 +347,7 @@ Partial Public Class ImportNewPdf
                     ' and each year has its own set of keys.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -363,7 +363,7 @@ Partial Public Class ImportNewPdf
                     ' The previous-year lookup and re-add steps match those of the other tags.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -381,7 +381,7 @@ Partial Public Class ImportNewPdf
                     ' CostOfMaterialsConsumedAndSales sums five dotted keys for each year.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -401,7 +401,7 @@ Partial Public Class ImportNewPdf
                     ' summed below.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     '' ''Part of CostOfMaterialsConsumedAndSales End 
@@ -423,7 +423,7 @@ Partial Public Class ImportNewPdf
                     ' OtherIncome sums three keys for each year.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -440,7 +440,7 @@ Partial Public Class ImportNewPdf
                     ' before the new record is added.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     '' ''Part of OtherIncome End 
@@ -458,7 +458,7 @@ Partial Public Class ImportNewPdf
                     ' 0 to the total.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
@@ -477,7 +477,7 @@ Partial Public Class ImportNewPdf
                     ' for every other tag.
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
-                        bllFinancialTag.Data_finTag.FlagN1 = CChar(c_L2)
+                        bllFinancialTag.Data_finTag.FlagN1 = CDbl(c_L2)
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0

@@ -68,11 +68,11 @@ Partial Class frm_ADTRpt
     End Class
     Friend NotInheritable Class TWordUtilitySM
         Public Const tbl_CorporateData As String = "tbl_CorporateData"
-        Public Const tbl_DataFill As String = ""
-        Public Const tbl_InstrumentDataLookup As String = ""
-        Public Const tbl_InstrumentTbl As String = ""
-        Public Const tbl_LookupCatTbl As String = ""
-        Public Const tbl_LookupData As String = ""
-        Public Const tbl_LookupLinkTbl As String = ""
+        Public Const tbl_DataFill As String = "tbl_DataFill"
+        Public Const tbl_InstrumentDataLookup As String = "tbl_InstrumentDataLookup"
+        Public Const tbl_InstrumentTbl As String = "tbl_InstrumentTbl"
+        Public Const tbl_LookupCatTbl As String = "tbl_LookupCatTbl"
+        Public Const tbl_LookupData As String = "tbl_LookupData"
+        Public Const tbl_LookupLinkTbl As String = "tbl_LookupLinkTbl"
     End Class
 End Class

@@ -19,13 +19,23 @@ Partial Class frm_AccountType
         Public Const Delete As String = ""
         Public Const Undelete As String = ""
     End Class
-    Friend DBM As Object
+    ' Passed where the BLL takes the company id.
+    Friend ReadOnly Property DBM As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Function DecodeString(ByVal arg1 As Object) As String
         Return ""
     End Function
     Friend Sub DialogBoxRightToLeft(ByVal arg1 As Object)
     End Sub
-    Friend frm_Main As Object
+    ' The main window that child screens open in.
+    Friend ReadOnly Property frm_Main As Form
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
     Friend Sub ListViewRightToLeft(ByVal arg1 As Object)
     End Sub
     Public mdr As System.Windows.Forms.DialogResult
@@ -36,7 +46,11 @@ Partial Class frm_AccountType
     Friend Const MSG_VNeedCertificateDisplayName As String = ""
     Friend Const MSG_VNeedCertificateName As String = ""
     Friend Const MSG_VNeedSelectRecord As String = ""
-    Friend Const MsgBoxApplication As String = ""
+    Friend ReadOnly Property MsgBoxApplication As String
+        Get
+            Return M_APP_NAME
+        End Get
+    End Property
     Friend Const TABLE_DESIGNATION As String = "DESIGNATION"
     Friend WatchCertificateVideoName As Object
 End Class

@@ -2,7 +2,9 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_AdminPwd
+    ' The "Exit" choice closes the program.
     Friend Sub EndApplication()
+        Application.Exit()
     End Sub
     Friend Const gc_ActiveCertificateFile As String = ""
     ' Message boxes carry the program name as their title.

@@ -19,9 +19,9 @@ Partial Class frm_ExportList
     End Class
     Friend NotInheritable Class wsConst
         Public Const CDT_Date As String = "CDT_Date"
-        Public Const CDT_Meet_ID As String = ""
-        Public Const CDT_Place As String = ""
-        Public Const CDT_Table As String = ""
-        Public Const CDT_Time As String = ""
+        Public Const CDT_Meet_ID As String = "CDT_Meet_ID"
+        Public Const CDT_Place As String = "CDT_Place"
+        Public Const CDT_Table As String = "CDT_Table"
+        Public Const CDT_Time As String = "CDT_Time"
     End Class
 End Class

@@ -1234,3 +1234,13 @@ Partial Class frm_FinancialTagging
         Return Nothing
     End Function
 End Class
+
+Partial Class frm_FinancialTagging
+    ' Net.ColumnValueString: a cell value as text for a filter literal (quotes doubled).
+    Friend NotInheritable Class Net
+        Public Shared Function ColumnValueString(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return CStr(value).Trim.Replace("'", "''")
+        End Function
+    End Class
+End Class

@@ -446,5 +446,15 @@ Partial Public Class frm_FinancialTaggingAOC4
         Friend Shared Function Rr(ByVal key As String) As String
             Return ""
         End Function
+        ' A cell value, or the default for a null.
+        Friend Shared Function NullToValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+            Return value
+        End Function
+        ' A cell value as text; "" for a null.
+        Friend Shared Function aib(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString
+        End Function
     End Class
 End Class

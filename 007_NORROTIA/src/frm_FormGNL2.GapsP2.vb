@@ -15,24 +15,24 @@ Partial Public Class frm_FormGNL2
     Private Const FrmType48 As Integer = 0
     Private Const Year_Selected As Integer = 0
     Friend WithEvents LabelProm1 As New Label
-    Private Const LabelProm2 As Integer = 0
-    Private Const LabelProm3 As Integer = 0
-    Private Const LabelProm4 As Integer = 0
-    Private Const LabelProm5 As Integer = 0
-    Private Const LabelProm6 As Integer = 0
-    Private Const LabelProm7 As Integer = 0
-    Private Const LabelProm8 As Integer = 0
-    Private Const LabelProm9 As Integer = 0
-    Private Const LabelProm10 As Integer = 0
-    Private Const LabelProm11 As Integer = 0
-    Private Const LabelProm12 As Integer = 0
+    Friend WithEvents LabelProm2 As New Label
+    Friend WithEvents LabelProm3 As New Label
+    Friend WithEvents LabelProm4 As New Label
+    Friend WithEvents LabelProm5 As New Label
+    Friend WithEvents LabelProm6 As New Label
+    Friend WithEvents LabelProm7 As New Label
+    Friend WithEvents LabelProm8 As New Label
+    Friend WithEvents LabelProm9 As New Label
+    Friend WithEvents LabelProm10 As New Label
+    Friend WithEvents LabelProm11 As New Label
+    Friend WithEvents LabelProm12 As New Label
     Friend WithEvents LabelProm14 As New Label
-    Private Const LabelProm15 As Integer = 0
-    Private Const LabelProm16 As Integer = 0
-    Private Const LabelProm17 As Integer = 0
-    Private Const LabelProm18 As Integer = 0
-    Private Const LabelProm19 As Integer = 0
-    Private Const LabelProm20 As Integer = 0
+    Friend WithEvents LabelProm15 As New Label
+    Friend WithEvents LabelProm16 As New Label
+    Friend WithEvents LabelProm17 As New Label
+    Friend WithEvents LabelProm18 As New Label
+    Friend WithEvents LabelProm19 As New Label
+    Friend WithEvents LabelProm20 As New Label
     Private Const TVal As String = ""
     Private Const TypeVal As Integer = 0
     Private Const FrmType22 As Integer = 0
@@ -77,4 +77,5 @@ Partial Public Class frm_FormGNL2
             End Get
         End Property
     End Class
+    Private Const TypeCode As String = ""
 End Class

@@ -49,34 +49,34 @@ Partial Public Class frm_GenerateXml
     Private Const ModuleID As String = ""
     Friend WithEvents IsCompanyAddressSame As New Label
     Friend WithEvents addfield As New Label
-    Private Const addfieldtxt As String = ""
+    Friend WithEvents addfieldtxt As New TextBox
     Friend WithEvents DESC_P_B As New Label
-    Private Const DESC_P_Btxt As String = ""
+    Friend WithEvents DESC_P_Btxt As New TextBox
     Friend WithEvents Is_Audited As New Label
     Private Const CurrentReportID As String = ""
     Friend WithEvents NodalOfficerName As New Label
-    Private Const NodalOfficerNametxt As String = ""
+    Friend WithEvents NodalOfficerNametxt As New TextBox
     Friend WithEvents NodalOfficerDesignation As New Label
-    Private Const NodalOfficerDesignationtxt As String = ""
+    Friend WithEvents NodalOfficerDesignationtxt As New TextBox
     Friend WithEvents TelNo As New Label
-    Private Const TelNotxt As String = ""
-    Private Const NameAddresstxt As String = ""
+    Friend WithEvents TelNotxt As New TextBox
+    Friend WithEvents NameAddresstxt As New TextBox
     Friend WithEvents NodalOfficerEmail As New Label
-    Private Const NodalOfficerEmailtxt As String = ""
+    Friend WithEvents NodalOfficerEmailtxt As New TextBox
     Friend WithEvents PrincipalBusiness As New Label
-    Private Const PrincipalBusinesstxt As String = ""
+    Friend WithEvents PrincipalBusinesstxt As New TextBox
     Friend WithEvents PrincipalOffice As New Label
-    Private Const PrincipalOfficetxt As String = ""
+    Friend WithEvents PrincipalOfficetxt As New TextBox
     Friend WithEvents CompanyAddress As New Label
-    Private Const CompanyAddresstxt As String = ""
+    Friend WithEvents CompanyAddresstxt As New TextBox
     Friend WithEvents AddressofOfficefilingtheForm As New Label
-    Private Const AddressofOfficefilingtheFormtxt As String = ""
+    Friend WithEvents AddressofOfficefilingtheFormtxt As New TextBox
     Friend WithEvents AuditorsName As New Label
-    Private Const AuditorsNametxt As String = ""
+    Friend WithEvents AuditorsNametxt As New TextBox
     Friend WithEvents AuditorsAddress As New Label
-    Private Const AuditorsAddresstxt As String = ""
+    Friend WithEvents AuditorsAddresstxt As New TextBox
     Friend WithEvents NameDSC As New Label
-    Private Const NameDSCtxt As String = ""
+    Friend WithEvents NameDSCtxt As New TextBox
     Private Const PanOfDSC As String = ""
     Friend WithEvents PanOfDSCtxt As New TextBox
     Private Const Passwordforrpt As String = ""
@@ -88,7 +88,7 @@ Partial Public Class frm_GenerateXml
     Private Const CertificateFilePath As String = ""
     Friend WithEvents CertificateFilePathtxt As New TextBox
     Friend WithEvents VerificationCode As New Label
-    Private Const VerificationCodetxt As String = ""
+    Friend WithEvents VerificationCodetxt As New TextBox
     Private Const Udin As String = ""
     Friend WithEvents Udintxt As New TextBox
     Private Const DirPANDSC As String = ""
@@ -102,21 +102,21 @@ Partial Public Class frm_GenerateXml
     Private Const CompAddDirectorECompany As String = ""
     Friend WithEvents CompAddDirectorECompanytxt As New TextBox
     Friend WithEvents Frm_Date As New Label
-    Private Const Frm_DateDateTimePicker As String = ""
+    Friend WithEvents Frm_DateDateTimePicker As New TextBox
     Friend WithEvents To_Date As New Label
-    Private Const To_DateDateTimePicker As String = ""
+    Friend WithEvents To_DateDateTimePicker As New TextBox
     Friend WithEvents BSDate As New Label
-    Private Const BSDateDateTimePicker As String = ""
+    Friend WithEvents BSDateDateTimePicker As New TextBox
     Friend WithEvents Caption As New Label
-    Private Const Captiontxt As String = ""
+    Friend WithEvents Captiontxt As New TextBox
     Friend WithEvents Periods_Covered As New Label
-    Private Const Periods_Coveredtxt As String = ""
+    Friend WithEvents Periods_Coveredtxt As New TextBox
     Friend WithEvents TxtAmountRounding As New Label
     Friend WithEvents TxtAmountRoundingtxt As New TextBox
     Friend WithEvents PlaceofSigning As New Label
-    Private Const PlaceofSignTxt As String = ""
+    Friend WithEvents PlaceofSignTxt As New TextBox
     Friend WithEvents DateofSigning As New Label
-    Private Const DateofSigntxt As String = ""
+    Friend WithEvents DateofSigntxt As New TextBox
     Friend WithEvents tbpgTaxonomyDetails As New TabPage
     Friend WithEvents tbpgCGPrinciple As New TabPage
     Friend WithEvents tbpgStandaloneCG As New TabPage

@@ -112,7 +112,7 @@ Public Class frm_RightPanel
         strSent = m_SeleWords.WordList(N).Trim & " " & strSent
         If strSent.Trim.Length <> 0 Then
           For intWordLoop As Integer = 0 To lvw_Diclist.Items.Count - 1
-            If UCase(Left(lvw_Diclist.Items(intWordLoop).SubItems(0).Text, Len(strSent.Trim))) = UCase(strSent.Trim) Then
+            If UCase(Strings.Left(lvw_Diclist.Items(intWordLoop).SubItems(0).Text, Len(strSent.Trim))) = UCase(strSent.Trim) Then
               lvw_Diclist.Items(intWordLoop).Selected = True
               lvw_Diclist.Items(intWordLoop).BackColor = Color.Blue
               lvw_Diclist.Items(intWordLoop).ForeColor = Color.White

@@ -317,7 +317,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' director list into vDsDirectorMaster and releases the business object again.
     ''' </summary>
     Private Sub fill_DirectorDataSet() Handles lv_ShareTransfer.KeyDown
-        Dim vDsDirectorMaster As DataSet
         If vObjDirectorMaster IsNot Nothing Then
             vObjDirectorMaster = Nothing
         End If
@@ -338,7 +337,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' then sets it to Nothing without reading it.
     ''' </summary>
     Private Sub fill_ShareAllotmentMbp1_DataSet() Handles cmb_Director_Applicant.SelectedIndexChanged
-        Dim vDsShareAllotment_MBP1 As DataSet
         Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareAllotment_MBP1 IsNot Nothing Then
@@ -358,7 +356,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads all authorised capital rows into vDsAuthCapital through a short-lived AuthCapital_BLL.
     ''' </summary>
     Private Sub fill_AuthorizeCaptialDataSet()
-        Dim vDsAuthCapital As DataSet
         Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsAuthCapital IsNot Nothing Then
@@ -397,7 +394,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads every share application master row into vDsShareApp_Master.
     ''' </summary>
     Private Sub fill_ShareAppMasDataSet()
-        Dim vDsShareApp_Master As DataSet
         Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareApp_Master IsNot Nothing Then
@@ -439,7 +435,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' for one master id.
     ''' </summary>
     Private Sub fill_ShareAppMasDataSet(ByVal vLocalSharesID As Integer)
-        Dim vDsShareApp_Master As DataSet
         Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsShareApp_Master IsNot Nothing Then
@@ -459,7 +454,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' Loads all issued capital rows into vDsIssuedCapital.
     ''' </summary>
     Private Sub fill_IssuedCapitalMasterDataSet()
-        Dim vDsIssuedCapital As DataSet
         Dim vObjException As Object
         vObjException = BrasatiaException.BrasatiaException.getNewObject
         If vDsIssuedCapital IsNot Nothing Then

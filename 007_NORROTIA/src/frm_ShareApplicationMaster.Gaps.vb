@@ -172,3 +172,20 @@ Partial Class frm_ShareApplicationMaster
     Friend CN_Line_Item_ID As Object
     Friend Msg_Header As Object
 End Class
+
+Partial Class frm_ShareApplicationMaster
+    ' Lists the companies for the "ALL" choice of the applicant combo.
+    Private Sub CompanyList()
+        LoadCompanyList()
+        FillCompanyList()
+    End Sub
+End Class
+
+Partial Class frm_ShareApplicationMaster
+    ' Data sets the fill methods load.
+    Private vDsDirectorMaster As DataSet
+    Private vDsShareAllotment_MBP1 As DataSet
+    Private vDsAuthCapital As DataSet
+    Private vDsShareApp_Master As DataSet
+    Private vDsIssuedCapital As DataSet
+End Class

@@ -12,31 +12,31 @@ Partial Public Class frm_XMLGen20B
     Private Const GRID_DateofSigning_COLUMN As Integer = 0
     Private Const GRID_DirDetailsNumOfShare_COLUMN As Integer = 0
     Private Const GRID_DirectorMasterId_COLUMN As Integer = 0
-    Private Const LBasic_directorsconfirmation As String = ""
-    Private Const LBasic_report_approved_on As String = ""
-    Private Const LBasic_Beginning_year As String = ""
-    Private Const LDir34_date As String = ""
-    Private Const LDir35_submitted As String = ""
-    Private Const LBasic_name_of_director_person_authorized As String = ""
-    Private Const TXBasic_name_of_director_person_authorized As String = ""
-    Private Const LBasic_in_part_III_explanation As String = ""
-    Private Const LBasic_in_part_V_explanation As String = ""
-    Private Const LBasic_data_type As String = ""
-    Private Const TXBasic_data_type As String = ""
-    Private Const LDir38_1_name_of_director_person_authorized As String = ""
-    Private Const TXDir38_1_name_of_director_person_authorized As String = ""
-    Private Const LDir38_2_designation_of_director_person_authorized As String = ""
-    Private Const TXDir38_2_designation_of_director_person_authorized As String = ""
-    Private Const LDir34_number_of_fully_paid_bonus_share As String = ""
-    Private Const LDir37_general_manager As String = ""
-    Private Const LDir36_directors As String = ""
-    Private Const LBasic_report_approved As String = ""
-    Private Const LBasic_in_part_III As String = ""
-    Private Const LDir34_date_given As String = ""
-    Private Const LBasic_ifrs As String = ""
-    Private Const RBBasic_ifrs As String = ""
-    Private Const LBasic_date As String = ""
-    Private Const DTBasic_date As String = ""
+    Friend WithEvents LBasic_directorsconfirmation As New Label
+    Friend WithEvents LBasic_report_approved_on As New Label
+    Friend WithEvents LBasic_Beginning_year As New Label
+    Friend WithEvents LDir34_date As New Label
+    Friend WithEvents LDir35_submitted As New Label
+    Friend WithEvents LBasic_name_of_director_person_authorized As New Label
+    Friend WithEvents TXBasic_name_of_director_person_authorized As New TextBox
+    Friend WithEvents LBasic_in_part_III_explanation As New Label
+    Friend WithEvents LBasic_in_part_V_explanation As New Label
+    Friend WithEvents LBasic_data_type As New Label
+    Friend WithEvents TXBasic_data_type As New TextBox
+    Friend WithEvents LDir38_1_name_of_director_person_authorized As New Label
+    Friend WithEvents TXDir38_1_name_of_director_person_authorized As New TextBox
+    Friend WithEvents LDir38_2_designation_of_director_person_authorized As New Label
+    Friend WithEvents TXDir38_2_designation_of_director_person_authorized As New TextBox
+    Friend WithEvents LDir34_number_of_fully_paid_bonus_share As New Label
+    Friend WithEvents LDir37_general_manager As New Label
+    Friend WithEvents LDir36_directors As New Label
+    Friend WithEvents LBasic_report_approved As New Label
+    Friend WithEvents LBasic_in_part_III As New Label
+    Friend WithEvents LDir34_date_given As New Label
+    Friend WithEvents LBasic_ifrs As New Label
+    Friend WithEvents RBBasic_ifrs As New TextBox
+    Friend WithEvents LBasic_date As New Label
+    Friend WithEvents DTBasic_date As New TextBox
     Private Const strConnectionString As String = ""
     Private Const GRID_Direct_ID_COLUMN As Integer = 0
     Private Const GRID_DirDetailsPercent_COLUMN As Integer = 0

@@ -10,7 +10,7 @@ Partial Class frm_issuedcaptial
         Public Const FlagClose As String = ""
         Public Const FlagEdit As String = ""
         Public Const Flaglastid As String = ""
-        Public Const ShareIssueCapital As String = ""
+        Public Const ShareIssueCapital As String = "ShareIssueCapital"
         Public Const SucessfullyUpdated As String = ""
         Public Const allotamount_atpar As String = ""
         Public Const cancel As String = ""

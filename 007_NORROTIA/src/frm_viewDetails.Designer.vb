@@ -263,7 +263,6 @@ Partial Class frm_ViewDetails
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.dgv_Detail, System.ComponentModel.ISupportInitialize).EndInit()
         Me._Nodedetail = New AdvancedDataGridView.TreeGridNode()
-        Me.Controls.Add(Me._Nodedetail)
         Me.ResumeLayout(False)
 
     End Sub

@@ -1,0 +1,18 @@
+' Members that CompanyPrefill uses and no piece declares, written from their callers.
+Partial Public Class CompanyPrefill
+    ' The prefill trace: each line, with the part of the program it comes from, goes to the
+    ' program's trace output.
+    Private NotInheritable Class glog
+        Friend Shared Sub Log(ByVal message As String, ByVal source As String)
+            Trace.WriteLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & " [" & source & "] " & message)
+        End Sub
+    End Class
+
+    ' The text of an HTML cell: tags dropped, character codes turned back into characters and
+    ' runs of white space made one space.
+    Private Function ga_CleanHTMLText(ByVal html As String) As String
+        Dim text As String = System.Text.RegularExpressions.Regex.Replace(If(html, ""), "<[^>]*>", " ")
+        text = System.Net.WebUtility.HtmlDecode(text)
+        Return System.Text.RegularExpressions.Regex.Replace(text, "\s+", " ").Trim
+    End Function
+End Class
