@@ -1,4 +1,6 @@
 ' Members that the pieces of Clsloan use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class Clsloan
     ' Puts the text into an RTF text node (a text node keeps its text in NodeKey).
     Friend Sub setnodetext(ByVal node As Global.Net.Sgoliver.NRtfTree.Core.RtfTreeNode, ByVal text As String)

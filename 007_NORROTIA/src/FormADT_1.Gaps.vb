@@ -1,4 +1,6 @@
 ' Members that the pieces of FormADT_1 use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class FormADT_1
     Friend sys_GetNameProgram As Object
     Friend Function tb_getTextSql(ParamArray args() As Object) As Object

@@ -33,4 +33,7 @@ Partial Public Class FrmMBP_3Excel
         Dim d As Double
         Return Double.TryParse(value, d)
     End Function
+    Private Function isValidationDate(ByVal value As String) As Boolean
+        Return IsDate(value)
+    End Function
 End Class

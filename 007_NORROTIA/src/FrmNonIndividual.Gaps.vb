@@ -1,4 +1,6 @@
 ' Members that the pieces of FrmNonIndividual use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class FrmNonIndividual
     Friend NotInheritable Class StoredProcedure
         Public Shared Subscriber As Object
@@ -79,4 +81,15 @@ Partial Class FrmNonIndividual
     End Class
     Friend Sub OfficeNoCheck(ParamArray args() As Object)
     End Sub
+End Class
+
+Partial Class FrmNonIndividual
+    ' CmbReason.Format reads a stored value for display: the value itself, or for an empty one
+    ' (Nothing/DBNull) "" when a column kind is given and 0 when none is.
+    Friend NotInheritable Class CmbReason
+        Public Shared Function Format(ByVal value As Object, Optional ByVal column As Object = Nothing) As Object
+            If value Is Nothing OrElse IsDBNull(value) Then Return If(column Is Nothing, CObj(0), CObj(""))
+            Return value
+        End Function
+    End Class
 End Class

@@ -791,8 +791,6 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.txtAuthPrsnMobile)
         Me.txtnoindPin = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtnoindPin)
-        Me.CmbReason = New WebControl.WebCombo()
-        Me.Controls.Add(Me.CmbReason)
         Me.CmbCategory = New WebControl.WebCombo()
         Me.Controls.Add(Me.CmbCategory)
         Me.txtCompany_CIN = New System.Windows.Forms.TextBox()
@@ -990,7 +988,6 @@ Partial Class FrmNonIndividual
     Friend WithEvents txtAuthPrsnEmail As System.Windows.Forms.TextBox
     Friend WithEvents txtAuthPrsnMobile As System.Windows.Forms.TextBox
     Friend WithEvents txtnoindPin As WebControl.WebTextBox
-    Friend WithEvents CmbReason As WebControl.WebCombo
     Friend WithEvents CmbCategory As WebControl.WebCombo
     Friend WithEvents txtCompany_CIN As System.Windows.Forms.TextBox
     Friend WithEvents txtBodyCorporate As System.Windows.Forms.TextBox

@@ -1,4 +1,6 @@
 ' Members that the pieces of Frm_BoaeMeeting use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class Frm_BoaeMeeting
     Friend NotInheritable Class ModGlobal
         Public Shared Function CheckNull(ParamArray args() As Object) As Object

@@ -126,7 +126,7 @@ Public Class Frm_Browser
             Dim v As Integer
 
             ' The directors are read from the fourth table element on the page (index 3).
-            Dim tbl As HTMLTable = CType(doc.getElementsByTagName("table").Cast(Of Object)(3), HTMLTable)
+            Dim tbl As HTMLTable = CType(doc.getElementsByTagName("table").Cast(Of Object)().ElementAt(3), HTMLTable)
 
             v = 0
             For Each neq As HTMLTableRow In CType(tbl.rows, IEnumerable)

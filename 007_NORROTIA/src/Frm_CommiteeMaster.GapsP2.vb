@@ -10,4 +10,9 @@ Partial Public Class Frm_CommiteeMaster
     Private Const DEFAULT_VAL As Integer = 0
     Private Const FY_ID As String = ""
     Private Const COMM_TABLE As String = ""
+    ' A database value as text, or the default for a null.
+    Private Function AssignToStr(ByVal value As Object, ByVal defaultValue As String) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
+        Return value.ToString
+    End Function
 End Class

@@ -71,4 +71,9 @@ Partial Public Class Frm_DirectorMas
             Return value
         End Function
     End Class
+    ' A list or database value as trimmed text; "" for a null.
+    Private Function CleanText(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return value.ToString.Trim
+    End Function
 End Class

@@ -1,4 +1,6 @@
 ' Members that the pieces of fmAdddetail use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class fmAdddetail
     Friend Function DecryptData(ParamArray args() As Object) As Object
         ' Value converted to the kind the second argument names ("String"/"c" for text, else a

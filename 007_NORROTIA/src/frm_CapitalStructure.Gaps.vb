@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_CapitalStructure use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_CapitalStructure
     ' Stages one field of the grid for the save: the element name (the cell's Tag) with the amount
     ' in the linked text member and the Id that member keeps in its Tag.

@@ -32,4 +32,19 @@ Partial Public Class frm_ChangeinAuthorisedCapital
         Friend Const [shareClassNum] As String = ""
         Friend Const [shareClassType] As String = ""
     End Class
+    Private NotInheritable Class eUtil
+        ' A database value as text; "" for a null.
+        Friend Shared Function ProtectNullStr(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString
+        End Function
+        ' A value, or 0 for a null (the parameter kind names the column's type).
+        Friend Shared Function ReplaceNull(ByVal value As Object, ByVal kind As String) As Object
+            If value Is Nothing OrElse IsDBNull(value) Then Return 0
+            Return value
+        End Function
+        ' The form keeps the look its designer gave it.
+        Friend Shared Sub SetFormProperties(ByVal form As Form)
+        End Sub
+    End Class
 End Class

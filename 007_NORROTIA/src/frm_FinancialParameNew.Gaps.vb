@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_FinancialParameNew use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_FinancialParameNew
     Friend NotInheritable Class cls_FnTable
         Public Shared FinancialParameter As Object

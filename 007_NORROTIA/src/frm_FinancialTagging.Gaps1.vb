@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_FinancialTagging use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_FinancialTagging
     Friend NotInheritable Class e_admin
         Public Shared cellcolumnname As Object
@@ -400,8 +402,9 @@ Partial Class frm_FinancialTagging
     Friend Function findCode(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function SrchNode(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The node of the form's tree grids whose cell text equals the key (first match), or Nothing.
+    Friend Function SrchNode(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
+        Return FindTreeNodeByCellText(Me, key)
     End Function
     Friend PropUsid As Object
     Friend gsXbrlTempXlsFile As Object

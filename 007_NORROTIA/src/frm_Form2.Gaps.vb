@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_Form2 use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_Form2
     Friend Function F2DE0CB(ParamArray args() As Object) As Object
         ' Value converted to the kind the second argument names ("String"/"c" for text, else a

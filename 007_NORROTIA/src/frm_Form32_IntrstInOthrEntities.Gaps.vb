@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_Form32_IntrstInOthrEntities use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_Form32_IntrstInOthrEntities
     Friend NotInheritable Class CommonFun
         Public Shared Function Decrypt(ParamArray args() As Object) As Object

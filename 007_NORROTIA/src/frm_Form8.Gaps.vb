@@ -1,4 +1,6 @@
 ' Members that the pieces of frm_Form8 use and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_Form8
     Friend Sub checkValueChange(ParamArray args() As Object)
     End Sub
@@ -305,3 +307,11 @@ Partial Class frm_Form8
         End Function
     End Class
 End Class
+
+' The program's form colours (NORROTIA.ColorSetting), as Form 8 calls it.
+Friend Module ColorSetting
+    ' Gives the form the standard window background.
+    Friend Sub SetBackColortoForm(ByVal frm As Form)
+        frm.BackColor = SystemColors.Control
+    End Sub
+End Module

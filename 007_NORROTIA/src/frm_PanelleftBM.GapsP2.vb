@@ -22,4 +22,9 @@ Partial Public Class frm_PanelleftBM
         If value Is Nothing OrElse IsDBNull(value) OrElse Not IsNumeric(value) Then Return 0
         Return CInt(value)
     End Function
+    ' True when the stored value reads as a time of day.
+    Private Function IsValidTime(ByVal value As Object) As Boolean
+        If value Is Nothing OrElse IsDBNull(value) Then Return False
+        Return IsDate(value.ToString)
+    End Function
 End Class

@@ -35,4 +35,6 @@ Partial Public Class frm_ShareCapital
     Friend WithEvents m_totalamtReserveforTreasuryHeldasTreasurySharesTextBox As New TextBox
     Friend WithEvents m_totalamtShareRedemptionReserveTextBox As New TextBox
     Friend WithEvents m_totalamtTotalTextBox As New TextBox
+    ' Hands the loading of the capital rows to the UI thread.
+    Private Delegate Sub LoadDataDelegate()
 End Class

@@ -41,4 +41,14 @@ Partial Public Class frm_ShareIncreaseDecrease
         Friend Const [UpdateButtonText] As String = ""
         Friend Const [ZeroConst] As String = ""
     End Class
+    Private NotInheritable Class UtilityCSB
+        ' A database value as text; "" for a null.
+        Friend Shared Shadows Function ToString(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString
+        End Function
+        ' The form keeps the look its designer gave it.
+        Friend Shared Sub SetFormProperties(ByVal form As Form)
+        End Sub
+    End Class
 End Class

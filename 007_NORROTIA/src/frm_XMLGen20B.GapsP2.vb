@@ -111,4 +111,16 @@ Partial Public Class frm_XMLGen20B
         If Not m.Success Then Return 0
         Return Val(m.Value)
     End Function
+    Private NotInheritable Class cls_Common
+        ' A value, or the default for a null or blank.
+        Friend Shared Function GetNull(ByVal value As Object, ByVal defaultValue As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse value.ToString = "" Then Return defaultValue
+            Return value
+        End Function
+        ' A shown number as plain text: thousands commas and spaces dropped.
+        Friend Shared Function DeFormatNo(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString.Replace(",", "").Replace(" ", "")
+        End Function
+    End Class
 End Class

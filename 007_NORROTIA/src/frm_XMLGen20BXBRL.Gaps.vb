@@ -1,4 +1,6 @@
 ' Members that frm_XMLGen20BXBRL.vb (a piece of frm_XMLGen20B) uses and no piece declares, written from their callers.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
+' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_XMLGen20B
     Friend Sub Store_value(ParamArray args() As Object)
     End Sub
