@@ -47,6 +47,16 @@ Namespace WeifenLuo.WinFormsUI
 
         ''' <summary>The forms shown in the panel, in the order they were shown.</summary>
         Public ReadOnly Property Contents() As List(Of DockContent) = New List(Of DockContent)
+
+        ''' <summary>Resumes layout of the panel; allWindows also resumes each form shown in it.</summary>
+        Public Overloads Sub ResumeLayout(ByVal performLayout As Boolean, ByVal allWindows As Boolean)
+            If allWindows Then
+                For Each content As DockContent In Contents
+                    content.ResumeLayout(performLayout)
+                Next
+            End If
+            ResumeLayout(performLayout)
+        End Sub
     End Class
 
     ''' <summary>A form that can be shown inside a DockPanel.</summary>
