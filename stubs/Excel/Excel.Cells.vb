@@ -419,9 +419,6 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
-        ''' <summary>The number format set on the range ("@" is text); kept, not applied to the values.</summary>
-        Public Property NumberFormat As Object
-
         Public Property Locked As Object
             Get
                 Dim v As Boolean
