@@ -24,7 +24,7 @@ Public Class CompanyPrefill
     ''' before posting, so a search sent right after GetCapchaText goes out on the same instance
     ''' that downloaded the captcha image.
     ''' </summary>
-    Dim tr As Brasatia.BrasatiaHTTPConnection.ExecuteHttpRequest
+    Dim tr As ExecuteHttpRequest
     ''' <summary>
     ''' Company record built by GetComDetails and created afresh on each of its calls.
     ''' GetComDirPrefil appends director rows to its obj_ComDirPrefil collection, so that method
@@ -59,7 +59,7 @@ Public Class CompanyPrefill
         ' address splits.
         Try
             ' A new request object per call, stored in the shared field.
-            tr = New Brasatia.BrasatiaHTTPConnection.ExecuteHttpRequest()
+            tr = New ExecuteHttpRequest()
 
             glog.Log("*****Getting data for Company details 'Social module'****************", "CompanyPrefill")
             glog.Log("*****Calling the company master data service****************", "CompanyPrefill")

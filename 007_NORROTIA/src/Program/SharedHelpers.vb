@@ -50,6 +50,23 @@ Public NotInheritable Class CommonFunctions
         End Select
     End Function
 
+    ''' <summary>
+    ''' Opens the template workbook of the program's Template folder in Excel (with its password,
+    ''' when one is given) and shows it; the sheet named is the one the user works in. A missing
+    ''' template is reported and gives False.
+    ''' </summary>
+    Public Shared Function OpenTemplate(ByVal fileName As String, ByVal password As String, ByVal sheetName As String) As Boolean
+        Dim path As String = Application.StartupPath & "\Template\" & fileName
+        If Not IO.File.Exists(path) Then
+            MessageBox.Show("Template file " & fileName & " not found.", M_APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+        Dim xlApp As New Excel.Application
+        xlApp.Workbooks.Open(path, Password:=If(password = "", Nothing, CObj(password)))
+        xlApp.Visible = True
+        Return True
+    End Function
+
 End Class
 
 ''' <summary>Helpers that the screens call as Utility.X: the message-box header and null checks.</summary>
