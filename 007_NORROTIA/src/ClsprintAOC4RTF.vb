@@ -349,7 +349,7 @@ Public Class Clsprintaoc4Rtf
                         Dim savetree As RtfTree
                         ' The edited tree goes through SaveTree and CleanTree, and the resulting
                         ' tree is the one written to disk.
-                        SaveTree(savetree, rtftree)
+                        Me.SaveTree(savetree, rtftree)
                         CleanTree(savetree)
 
                         Try

@@ -2,12 +2,26 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_RuntimeformBM
-    Public blnOk As Object
+    ' frm_PanelmainBM's names for the dialog's results: IsSaved, ControlValues and FormatCombos.
+    Public ReadOnly Property blnOk As Boolean
+        Get
+            Return IsSaved
+        End Get
+    End Property
     Friend WithEvents grpDynamic As New GroupBox
-    Public Function ht_replacedata(ByVal arg1 As Object) As Object
-        Return Nothing
-    End Function
-    Public ht_RepOfficerData As Object
+    Public ReadOnly Property ht_replacedata As Hashtable
+        Get
+            Return ControlValues
+        End Get
+    End Property
+    Public Property ht_RepOfficerData As Hashtable
+        Get
+            Return FormatCombos
+        End Get
+        Set(ByVal value As Hashtable)
+            FormatCombos = value
+        End Set
+    End Property
     Friend NotInheritable Class Webtelctrl
         Public Shared Function NullToString(ParamArray args() As Object) As String
             Return ""

@@ -39,7 +39,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         ' "c." or "a." is replaced by Balance, Cash or Assets. For example, "B.Equity(BS)" gives
         ' "b.equity", whose prefix "b." yields "Balance", while "Reserves(X)" gives "reserves".
         ' The text must contain "(", because its position minus one is passed to Mid as a length.
-        Dim ParentAcName As String = IIf(Mid(Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "b.", "Balance", IIf(Mid(Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "c.", "Cash", IIf(Mid(Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "a.", "Assets", Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1))))
+        Dim ParentAcName As String = IIf(Strings.Mid(Strings.Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "b.", "Balance", IIf(Strings.Mid(Strings.Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "c.", "Cash", IIf(Strings.Mid(Strings.Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1), 1, 2) = "a.", "Assets", Strings.Mid(LCase(CStr(e.Cells(0).Value)), 1, InStr(LCase(CStr(e.Cells(0).Value)), "(") - 1))))
         ' A label that starts with "(" gives an empty name. The whole lookup is then skipped, but
         ' the Insert below still runs on an empty FinancialTag_BLL.
         If ParentAcName.Trim.Length > 0 Then

@@ -273,7 +273,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         Else
             ' The arguments 0 and 16 map to the OK button and the error icon. Exit Sub returns
             ' here, so the two reference clearings below run only on the success path.
-            Dim result = MessageBox.Show(err.DatabaseError, Table3, 0, 16)
+            Dim result = MessageBox.Show(err.DatabaseError, Table3, CType(0, MessageBoxButtons), CType(16, MessageBoxIcon))
             Exit Sub
         End If
         ' Releases the references only after LoadTag has finished.

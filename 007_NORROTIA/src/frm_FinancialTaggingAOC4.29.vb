@@ -444,7 +444,7 @@ Start:
                 'Update
                 Dim r1() As DataRow = Me.mnf.Tables("tData").Select("Col4 = " & Me.mmw)
 
-                For Each row In r1
+                For Each row As DataRow In r1
                     Me.mms.Data_finTag.ID = 12
                     Me.mms.Data_finTag.Amount = 0
                     Me.mms.Data_finTag.FYear = Me.mmv

@@ -700,7 +700,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.__n76041893ded822cad95e7825)
         Me.__nd26b715881de3752c4e857a1 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.__nd26b715881de3752c4e857a1)
-        Me.tvList = New System.Windows.Forms.TreeView()
+        Me.tvList = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tvList)
         Me.btnLoadPresentation = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnLoadPresentation)
@@ -953,10 +953,6 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Controls.Add(Me.fpSpread12)
         Me.xlWorkBook = New AxOWC11.AxSpreadsheet()
         Me.Controls.Add(Me.xlWorkBook)
-        Me.VB6 = New WebControl.WebCombo()
-        Me.Controls.Add(Me.VB6)
-        Me.mnt = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.mnt)
         Me.dgv_CurrentPeriod = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.dgv_CurrentPeriod)
         Me.TV_Task = New AdvancedDataGridView.TreeGridView()
@@ -1007,7 +1003,7 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents __nd2b626dae0c97499d0cc2bdc As System.Windows.Forms.Button
     Friend WithEvents __n76041893ded822cad95e7825 As System.Windows.Forms.Button
     Friend WithEvents __nd26b715881de3752c4e857a1 As System.Windows.Forms.Button
-    Friend WithEvents tvList As System.Windows.Forms.TreeView
+    Friend WithEvents tvList As AdvancedDataGridView.TreeGridView
     Friend WithEvents btnLoadPresentation As System.Windows.Forms.Button
     Friend WithEvents btnLoadFootnotes As System.Windows.Forms.Button
     Friend WithEvents btnLoadTagging As System.Windows.Forms.Button
@@ -1078,8 +1074,6 @@ Partial Class frm_FinancialTaggingAOC4
     Friend WithEvents i As AdvancedDataGridView.TreeGridNode
     Friend WithEvents sectionNode As AdvancedDataGridView.TreeGridNode
     Friend WithEvents xlWorkBook As AxOWC11.AxSpreadsheet
-    Friend WithEvents VB6 As WebControl.WebCombo
-    Friend WithEvents mnt As WebControl.WebTextBox
     Friend WithEvents dgv_CurrentPeriod As GenericDataGridView.GenericDataGridView
     Friend WithEvents frmWaitForm As frm_wait
     Friend WithEvents TV_Task As AdvancedDataGridView.TreeGridView

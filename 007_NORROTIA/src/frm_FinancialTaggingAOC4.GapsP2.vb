@@ -119,8 +119,8 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Const AF_Row As String = ""
     Private Const AF_Sheet As String = ""
     Private Const AF_Max As Integer = 0
-    Private Const blnFootNoteSaved As Boolean = False
-    Private Const blnTagDataSaved As Boolean = False
+    Private blnFootNoteSaved As Boolean = False
+    Private blnTagDataSaved As Boolean = False
     Private Const FinanceYearCount As Integer = 0
     Private Const colFYear As String = ""
     Private Const TableNames_AOC4 As String = ""

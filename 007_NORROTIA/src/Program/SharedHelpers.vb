@@ -164,4 +164,9 @@ Public NotInheritable Class GlobalVariables
         End Get
     End Property
 
+    ''' <summary>Plain stand-in: no code or table holds a branch code for the templates; it is "".</summary>
+    Public Shared Function GetBranchCode() As String
+        Return ""
+    End Function
+
 End Class

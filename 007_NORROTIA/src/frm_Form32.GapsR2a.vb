@@ -1,0 +1,40 @@
+' More members that frm_Form32 and its callers use and no piece declares, written from their callers.
+Partial Class frm_Form32
+
+    ''' <summary>
+    ''' The directors grid that frm_Form32_DtlsOfDirector fills row by row: the form's director
+    ''' details grid under the name that form uses.
+    ''' </summary>
+    Friend ReadOnly Property grd_Director As GenericDataGridView.GenericDataGridView
+        Get
+            Return grd_DirectorDetails
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The save behind btn_Save is procDataSave, which handles the same click; nothing more is
+    ''' written here, so a click saves once.
+    ''' </summary>
+    Private Sub SaveData()
+    End Sub
+
+    ''' <summary>Qualification shown for a stored value: the combo item at that index, else the value as text.</summary>
+    Private Function bgi(ByVal value As Object) As String
+        Return ComboTextFor(cmbQualificationMD_MenDir, value)
+    End Function
+
+    ''' <summary>Designation shown for a stored value: the combo item at that index, else the value as text.</summary>
+    Private Function bgj(ByVal value As Object) As String
+        Return ComboTextFor(cmbDesignationMD_MenDir, value)
+    End Function
+
+    Private Shared Function ComboTextFor(ByVal cmb As ComboBox, ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Dim s As String = value.ToString().Trim()
+        Dim i As Integer
+        If cmb IsNot Nothing AndAlso Integer.TryParse(s, i) AndAlso i >= 0 AndAlso i < cmb.Items.Count Then
+            Return cmb.Items(i).ToString()
+        End If
+        Return s
+    End Function
+End Class
