@@ -2,20 +2,22 @@
 ' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class DirectorMasterAddidtionldetails
+    ' LayoutValues / LayoutTexts: numeric-id lookups of layout values the code hides. Plain stand-ins
+    ' returning the type's empty value (0 or ""); no decoder.
     Friend NotInheritable Class LayoutValues
-        Public Shared Function IntAt(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function IntAt(ByVal id As Integer) As Integer
+            Return 0
         End Function
-        Public Shared Function DoubleAt(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function DoubleAt(ByVal id As Integer) As Double
+            Return 0
         End Function
-        Public Shared Function SingleAt(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function SingleAt(ByVal id As Integer) As Single
+            Return 0
         End Function
     End Class
     Friend NotInheritable Class LayoutTexts
-        Public Shared Function TextAt(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function TextAt(ByVal id As Integer) As String
+            Return ""
         End Function
     End Class
     Friend NotInheritable Class objEncrypDecrypt

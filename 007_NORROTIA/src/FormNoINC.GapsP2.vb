@@ -7,7 +7,6 @@ Partial Public Class FormNoINC
     Private Const gs_SS_ID As String = ""
     Private Const Table4 As String = ""
     Private Const Nilai As String = ""
-    Private Const _ReIsActive As String = ""
     Private Const DebetUserName As String = ""
     Private Const INFO_INPUT_DATA_SUCCESS As String = ""
     Private Const DebetHeader As String = ""

@@ -14,7 +14,6 @@ Partial Public Class Frm_DirectorMas
     Private Const CS_Table_DirmMster_Field_LName As String = ""
     Private Const ConstDateNull As String = ""
     Private Const AA As String = ""
-    Private Const BindFormData As String = ""
     Private Const M48_STR03 As String = ""
     Private Const WebC4AppMsgheader As String = ""
     Private Const M48_STR06 As String = ""

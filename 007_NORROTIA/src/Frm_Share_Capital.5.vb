@@ -279,22 +279,22 @@ Partial Public Class Frm_Share_Capital
     Private Sub ToolTipIn(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxOWC11.ClickEvent
 
         If AxOWC11.ActiveCell.Row = 83 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHB.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHB), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
         If AxOWC11.ActiveCell.Row = 84 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHF.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHF), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
         If AxOWC11.ActiveCell.Row = 86 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHK.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHK), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
         If AxOWC11.ActiveCell.Row = 87 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHM.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHM), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
         If AxOWC11.ActiveCell.Row = 88 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHO.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHO), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
         If AxOWC11.ActiveCell.Row = 90 And AxOWC11.ActiveCell.Column = 3 Then
-            Call PopupBalloon(txt149HHT.tooltip, AxOWC11, ToolTipIcon.Info, "", 0, 0)
+            Call PopupBalloon(MyToolTip.GetToolTip(txt149HHT), AxOWC11, ToolTipIcon.Info, "", 0, 0)
         End If
 
     End Sub

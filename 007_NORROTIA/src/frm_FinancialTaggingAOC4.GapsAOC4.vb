@@ -92,6 +92,7 @@ Partial Public Class frm_FinancialTaggingAOC4
             Return CLSCompny.c_CompId
         End Function
     End Class
+    ' objWebUtil.ConnString is what the BLL Insert calls take as their company id.
     Friend NotInheritable Class objWebUtil
         Public Shared ReadOnly Property ConnString As Integer
             Get
@@ -598,7 +599,11 @@ Partial Public Class frm_FinancialTaggingAOC4
         If Double.TryParse(CStr(value).Replace(",", ""), d) Then Return d
         Return 0
     End Function
+    ' Saves the tag entity that FillTagEntity filled; a failed save shows the database error.
     Private Function SaveTagging() As Boolean
+        objException = BrasatiaException.BrasatiaException.getNewObject()
+        If objFinancialTagBLL.Insert(objException, CLSCompny.c_CompId) Then Return True
+        MessageBox.Show(objException.DatabaseError, FORM_NAME, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Return False
     End Function
     Private Sub FillTagEntity(ByVal node As AdvancedDataGridView.TreeGridNode, ByVal cell As Object)

@@ -76,6 +76,12 @@ Partial Public Class frm_FormGNL2
                 Return Global.NORROTIA.AppTitle
             End Get
         End Property
+        ' The company the form's records are saved for (FormGNL2_BLL.Insert takes its id).
+        Friend Shared ReadOnly Property ConnectionString As Integer
+            Get
+                Return Global.NORROTIA.CompanyID
+            End Get
+        End Property
     End Class
     Private Const TypeCode As String = ""
 End Class

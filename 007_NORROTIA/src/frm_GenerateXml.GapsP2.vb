@@ -77,29 +77,29 @@ Partial Public Class frm_GenerateXml
     Friend WithEvents AuditorsAddresstxt As New TextBox
     Friend WithEvents NameDSC As New Label
     Friend WithEvents NameDSCtxt As New TextBox
-    Private Const PanOfDSC As String = ""
+    Friend WithEvents PanOfDSC As New Label
     Friend WithEvents PanOfDSCtxt As New TextBox
-    Private Const Passwordforrpt As String = ""
+    Friend WithEvents Passwordforrpt As New Label
     Friend WithEvents Passwordfortxt As New TextBox
-    Private Const ConfirmPassword As String = ""
+    Friend WithEvents ConfirmPassword As New Label
     Friend WithEvents ConfirmPasswordtxt As New TextBox
-    Private Const SerialNo As Integer = 0
+    Friend WithEvents SerialNo As New Label
     Friend WithEvents SerialNotxt As New TextBox
-    Private Const CertificateFilePath As String = ""
+    Friend WithEvents CertificateFilePath As New Label
     Friend WithEvents CertificateFilePathtxt As New TextBox
     Friend WithEvents VerificationCode As New Label
     Friend WithEvents VerificationCodetxt As New TextBox
-    Private Const Udin As String = ""
+    Friend WithEvents Udin As New Label
     Friend WithEvents Udintxt As New TextBox
-    Private Const DirPANDSC As String = ""
+    Friend WithEvents DirPANDSC As New Label
     Friend WithEvents DirPANDSCTxt As New TextBox
-    Private Const NameofDirector As String = ""
+    Friend WithEvents NameofDirector As New Label
     Friend WithEvents NameofDirectortxt As New TextBox
-    Private Const DirectorDIN As String = ""
+    Friend WithEvents DirectorDIN As New Label
     Friend WithEvents DirectorDINtxt As New TextBox
-    Private Const DirectorECompany As String = ""
+    Friend WithEvents DirectorECompany As New Label
     Friend WithEvents DirectorECompanytxt As New TextBox
-    Private Const CompAddDirectorECompany As String = ""
+    Friend WithEvents CompAddDirectorECompany As New Label
     Friend WithEvents CompAddDirectorECompanytxt As New TextBox
     Friend WithEvents Frm_Date As New Label
     Friend WithEvents Frm_DateDateTimePicker As New TextBox

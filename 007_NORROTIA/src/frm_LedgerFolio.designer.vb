@@ -685,12 +685,6 @@ Partial Class frm_LedgerFolio
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ContextMenuStrip.ResumeLayout(False)
-        Me.GvColNo3 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GvColNo3)
-        Me.GvColNo6 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GvColNo6)
-        Me.GvColNo7 = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.GvColNo7)
         Me.ResumeLayout(False)
 
     End Sub
@@ -737,7 +731,4 @@ Partial Class frm_LedgerFolio
     Friend WithEvents btn_transwo As System.Windows.Forms.RadioButton
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents GvColNo3 As WebControl.WebTextBox
-    Friend WithEvents GvColNo6 As WebControl.WebTextBox
-    Friend WithEvents GvColNo7 As WebControl.WebTextBox
 End Class

@@ -4,9 +4,9 @@
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class uc_MdiMain
     Private Const CompanyTypeCompany As String = ""
-    Private Const ContextMenuStrip14 As String = ""
-    Private Const ContextMenuStrip28 As String = ""
-    Private Const ContextMenuStrip22 As String = ""
+    Friend WithEvents ContextMenuStrip14 As New ContextMenuStrip
+    Friend WithEvents ContextMenuStrip28 As New ContextMenuStrip
+    Friend WithEvents ContextMenuStrip22 As New ContextMenuStrip
     Private Const DS_Company_Id As String = ""
     Private Const TBL_FB_Form_DPT3_DB As String = ""
     Private Const DPT3_TITLE As String = ""
@@ -61,32 +61,35 @@ Partial Public Class uc_MdiMain
         Friend Const [M_QS_NEW] As String = ""
         Friend Const [SetFinancialPeriod] As String = ""
     End Class
-    Private NotInheritable Class MiV
-        Friend NotInheritable Class Tbl
-            Friend Const [BoardMeeting] As String = ""
-            Friend Const [Commitee] As String = ""
-            Friend Const [Form2] As String = ""
-            Friend Const [Form8] As String = ""
-        End Class
-        Friend NotInheritable Class Var
-            Friend Const [appName] As String = ""
-            Friend Const [BalanceYear] As String = ""
-            Friend Const [CompanyType] As String = ""
-            Friend Const [CompanyTypeDefECA4] As String = ""
-            Friend Const [CompanyTypeLLP] As String = ""
-            Friend Const [FinancialYear] As String = ""
-            Friend Const [Form17] As String = ""
-            Friend Const [Form2] As String = ""
-            Friend Const [Form5] As String = ""
-            Friend Const [Form8] As String = ""
-            Friend Const [FormAOC4] As String = ""
-            Friend Const [FormECA4] As String = ""
-            Friend Const [HasParameterDirectors] As String = ""
-            Friend NotInheritable Class MenuOptions
-                Friend Const [Create] As String = ""
-                Friend Const [Update] As String = ""
-            End Class
+    Friend WithEvents ContextMenuStrip20 As New ContextMenuStrip
+End Class
+
+' The names uc_MdiMain reads through MiV, also as NORROTIA.MiV: values the code hides, plain stand-ins holding "".
+Friend NotInheritable Class MiV
+    Friend NotInheritable Class Tbl
+        Friend Const [BoardMeeting] As String = ""
+        Friend Const [Commitee] As String = ""
+        Friend Const [Form2] As String = ""
+        Friend Const [Form8] As String = ""
+    End Class
+    Friend NotInheritable Class Var
+        Friend Const [appName] As String = ""
+        Friend Const [Company_Type_NRULE] As String = ""
+        Friend Const [BalanceYear] As String = ""
+        Friend Const [CompanyType] As String = ""
+        Friend Const [CompanyTypeDefECA4] As String = ""
+        Friend Const [CompanyTypeLLP] As String = ""
+        Friend Const [FinancialYear] As String = ""
+        Friend Const [Form17] As String = ""
+        Friend Const [Form2] As String = ""
+        Friend Const [Form5] As String = ""
+        Friend Const [Form8] As String = ""
+        Friend Const [FormAOC4] As String = ""
+        Friend Const [FormECA4] As String = ""
+        Friend Const [HasParameterDirectors] As String = ""
+        Friend NotInheritable Class MenuOptions
+            Friend Const [Create] As String = ""
+            Friend Const [Update] As String = ""
         End Class
     End Class
-    Friend WithEvents ContextMenuStrip20 As New ContextMenuStrip
 End Class

@@ -1,0 +1,61 @@
+' Members that frm_FormGNL2 uses and no piece declares (round 2, r2b), written from their callers.
+' Where nothing shows what a step does, its body is empty and says so.
+Partial Public Class frm_FormGNL2
+
+    ''' <summary>A control's value for a record field: the value, or the default when it has none.</summary>
+    Private NotInheritable Class FormUtil
+        Friend Shared Function AddValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse value.ToString.Trim.Length = 0 Then Return defaultValue
+            Return value
+        End Function
+    End Class
+
+    ''' <summary>Table names of the form's data set: values the code hides, plain stand-ins ("").</summary>
+    Private NotInheritable Class Tbl
+        Friend Const tFormGNL2 As String = ""
+    End Class
+
+    ''' <summary>The screen's texts in another language; no file holds them, so they stay as designed.</summary>
+    Private Sub SetLanguage(ByVal frm As Form)
+    End Sub
+
+    ''' <summary>The tax-year list; no control or table of the form holds one, so there is nothing to fill.</summary>
+    Private Sub buildComboTaxYear()
+    End Sub
+
+    ''' <summary>Follows a change of subsidiary; the form has no subsidiary list, so nothing changes.</summary>
+    Private Sub CmbNameOfSubsidiariesSelectedIndexChanged()
+    End Sub
+
+    ''' <summary>Whether a Word template may be uploaded; no file shows the check, so none is.</summary>
+    Private Function check_word_3tier() As Boolean
+        Return False
+    End Function
+
+    ''' <summary>Uploads the Word template; runs only after check_word_3tier allows it.</summary>
+    Private Sub Uploadtemp()
+    End Sub
+
+    ''' <summary>Elements beyond the standard ones; the form defines none.</summary>
+    Private Sub AddElementsCustom()
+    End Sub
+
+    ''' <summary>Keeps the id of the record just saved as the one the screen shows.</summary>
+    Private Sub SaveCreatedFormType()
+        XCode = _IDCreatedFormType
+    End Sub
+
+    ''' <summary>Shows the saved record again.</summary>
+    Private Sub LoadFormData()
+        Get_Data()
+    End Sub
+
+    ''' <summary>Names of the stored codes: no table of the form holds them, so the code is shown as stored.</summary>
+    Private Function GetIndName(ByVal code As Object) As String
+        Return get_nvl(code)
+    End Function
+
+    Private Function GetNOName(ByVal code As Object) As String
+        Return get_nvl(code)
+    End Function
+End Class
