@@ -7,9 +7,10 @@ Partial Public Class FormNoINC
                 Return CompanyID
             End Get
         End Property
-        Public Shared ReadOnly Property Server_Date As Date
+        ''' <summary>The date of the day as the number the business layer stores.</summary>
+        Public Shared ReadOnly Property Server_Date As Integer
             Get
-                Return Date.Today
+                Return CInt(WebControlCS.UtilHelper.DateToNumber(Date.Today))
             End Get
         End Property
     End Class

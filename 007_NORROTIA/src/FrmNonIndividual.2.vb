@@ -51,13 +51,13 @@ Partial Public Class FrmNonIndividual
         objSubscriber = New FormNoINC_BLL
         ' The handler takes no parameters because Visual Basic's relaxed delegates allow it to
         ' omit them. The save therefore calls it directly to reload this table.
-        dtSubscriberList = objSubscriber.GetFrom_allNomination(WebCommon.SubscriberID)
+        dtSubscriberList = objSubscriber.GetFrom_allNomination(WebCommon.SubscriberID).Tables(0)
         objSubscriber = Nothing
     End Sub
 
     Private Sub btnCreate1_Click() Handles btnCreate1.Click
         objSubscriber = New FormNoINC_BLL
-        dtsub_Nomination = objSubscriber.GetFrom_Nomination(WebCommon.SubscriberID, idSubscriber)
+        dtsub_Nomination = objSubscriber.GetFrom_Nomination(WebCommon.SubscriberID, idSubscriber).Tables(0)
         objSubscriber = Nothing
     End Sub
 

@@ -334,19 +334,19 @@ Public Class fmAdddetail
                     ' picker stays unchecked from cleardata, so saving again does not write that
                     ' date.
                     If DecryptData(_dr(0)("dobminor"), "Double") > 0 Then
-                        Me.dtt_regiss.Value = DateToNumber(_dr(0)("dobminor"))
+                        Me.dtt_regiss.Value = NumberToDate(_dr(0)("dobminor"))
                         Me.dtt_regiss.Checked = True
                     End If
                     If DecryptData(_dr(0)("datebcom"), "Double") > 0 Then
-                        Me.dt_becom.Value = DateToNumber(_dr(0)("datebcom"))
+                        Me.dt_becom.Value = NumberToDate(_dr(0)("datebcom"))
                         Me.dt_becom.Checked = True
                     End If
                     If DecryptData(_dr(0)("datecess"), "Double") > 0 Then
-                        Me.dt_cession.Value = DateToNumber(_dr(0)("datecess"))
+                        Me.dt_cession.Value = NumberToDate(_dr(0)("datecess"))
                         Me.dt_cession.Checked = True
                     End If
                     If DecryptData(_dr(0)("datedecsec"), "Double") > 0 Then
-                        Me.dt_section.Value = DateToNumber(_dr(0)("datedecsec"))
+                        Me.dt_section.Value = NumberToDate(_dr(0)("datedecsec"))
                         Me.dt_section.Checked = True
                     End If
 

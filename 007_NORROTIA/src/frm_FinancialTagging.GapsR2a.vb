@@ -6,6 +6,13 @@ Partial Public Class frm_FinancialTagging
     Private Const idColumn As String = ""
     Private Const COLUMN_ID As Integer = 0
 
+    ''' <summary>What FinancialTag_BLL.Insert takes in this place: the signed-in company id.</summary>
+    Private ReadOnly Property strConnection As Integer
+        Get
+            Return CompanyID
+        End Get
+    End Property
+
     ''' <summary>The main window, as the parent of the screens opened from here.</summary>
     Private NotInheritable Class Mdi_Form
         Public NotInheritable Class info

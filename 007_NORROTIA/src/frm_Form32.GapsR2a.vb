@@ -38,3 +38,17 @@ Partial Class frm_Form32
         Return s
     End Function
 End Class
+
+Partial Class frm_Form32
+    ''' <summary>The director master screen opened from the directors grid.</summary>
+    Private Frm_DirectorMas_obj As Frm_DirectorMas
+End Class
+
+Partial Class frm_Form32
+    ''' <summary>What the Form32 BLL calls take in this place: the signed-in company id.</summary>
+    Private ReadOnly Property strConnection As Integer
+        Get
+            Return CompanyID
+        End Get
+    End Property
+End Class

@@ -12,7 +12,6 @@ Partial Public Class frm_Form5
     Friend WithEvents __n9d1e0e2d9459d06523ad13e2 As New TextBox
     Friend WithEvents __nbd3dd7a61e34584edd374ac1 As New TextBox
     Private Const demoflag As String = ""
-    Private Const get_data As String = ""
     Friend WithEvents TextBox56 As New TextBox
     Friend WithEvents TextBox61 As New TextBox
     Friend WithEvents TextBox60 As New TextBox
@@ -79,7 +78,7 @@ Partial Public Class frm_Form5
     Friend WithEvents __nb94f82274fe77dff278988a9 As New TextBox
     Friend WithEvents __n8193d835eb3a0be71e44c520 As New Label
     Friend WithEvents __n5e85a80a2860b31e0ded8881 As New TextBox
-    Private Const __n7fac881506fcb40e1779538a As String = ""
+    Friend WithEvents __n7fac881506fcb40e1779538a As New GroupBox
     Friend WithEvents __ndc0e9c3658a1a3ed1ec94274 As New Label
     Friend WithEvents __n68aa2e2ee5dff96e3355e6c7 As New Label
     Friend WithEvents __nf334b7ac5bcab376b6d8bcbf As New Label
@@ -97,7 +96,7 @@ Partial Public Class frm_Form5
     Friend WithEvents __nc34a0b4e6f1297c63e046fcd As New Label
     Friend WithEvents __n6d7b54f0ec7443b5090dc85a As New Label
     Friend WithEvents __n50cff72c8e550546d661ec23 As New Label
-    Private Const __nc79b932e1e1da3c0e098e5ad As String = ""
+    Friend WithEvents __nc79b932e1e1da3c0e098e5ad As New DateTimePicker
     Friend WithEvents __n44602a999abbebedf7de0ae1 As New Label
     Friend WithEvents __n86cf384458ee22739ac999ee As New TextBox
     Friend WithEvents __n5b14ff9634f797f01b64af99 As New Label
@@ -277,16 +276,16 @@ Partial Public Class frm_Form5
     Friend WithEvents lblValue6 As New Label
     Friend WithEvents lblValue7 As New Label
     Friend WithEvents lblValue8 As New Label
-    Friend WithEvents nudExtra1 As New NumericUpDown
-    Friend WithEvents nudExtra2 As New NumericUpDown
-    Friend WithEvents nudValue1 As New NumericUpDown
-    Friend WithEvents nudValue2 As New NumericUpDown
-    Friend WithEvents nudValue3 As New NumericUpDown
-    Friend WithEvents nudValue4 As New NumericUpDown
-    Friend WithEvents nudValue5 As New NumericUpDown
-    Friend WithEvents nudValue6 As New NumericUpDown
-    Friend WithEvents nudValue7 As New NumericUpDown
-    Friend WithEvents nudValue8 As New NumericUpDown
+    Friend WithEvents nudExtra1 As New WebControl.WebCombo
+    Friend WithEvents nudExtra2 As New WebControl.WebCombo
+    Friend WithEvents nudValue1 As New TextBox
+    Friend WithEvents nudValue2 As New TextBox
+    Friend WithEvents nudValue3 As New TextBox
+    Friend WithEvents nudValue4 As New TextBox
+    Friend WithEvents nudValue5 As New TextBox
+    Friend WithEvents nudValue6 As New TextBox
+    Friend WithEvents nudValue7 As New TextBox
+    Friend WithEvents nudValue8 As New TextBox
     Friend WithEvents rdbChoice1A As New RadioButton
     Friend WithEvents rdbChoice1B As New RadioButton
     Friend WithEvents rdbChoice2A As New RadioButton
@@ -303,7 +302,7 @@ Partial Public Class frm_Form5
     Friend WithEvents rdbOption3 As New RadioButton
     Friend WithEvents rdbOption4 As New RadioButton
     Friend WithEvents rdbOption5 As New RadioButton
-    Friend WithEvents txtExtra3 As New TextBox
+    Friend WithEvents txtExtra3 As New WebControl.WebCombo
     Friend WithEvents txtFlags1Note1 As New TextBox
     Friend WithEvents txtFlags1Note2 As New TextBox
     Friend WithEvents txtFlags1Note3 As New TextBox

@@ -154,8 +154,8 @@ Partial Public Class frm_GenerateXml
     Friend WithEvents txtDocType As New TextBox
     Friend WithEvents lblDirectorName As New Label
     Friend WithEvents cmb_DirectorName As New WebControl.WebCombo
-    Private Const lblDesignation As String = ""
-    Private Const cmb_Designation As String = ""
+    Friend WithEvents lblDesignation As New Label
+    Friend WithEvents cmb_Designation As New WebControl.WebCombo
     Friend WithEvents lbllisted As New Label
     Friend WithEvents lblboard As New Label
     Friend WithEvents lblsignng_SameAuditor As New Label

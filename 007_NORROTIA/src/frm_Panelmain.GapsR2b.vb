@@ -55,11 +55,13 @@ Partial Public Class frm_Panelmain
     ''' <summary>The city's name from the company database's City table ("" when unknown).</summary>
     Private Function GetCityCodeCompany(ByVal cityId As Integer) As String
         If cityId = 0 Then Return ""
-        Dim cmd As New OleDb.OleDbCommand("SELECT CityName FROM City WHERE CityId = ?")
-        cmd.Parameters.AddWithValue("@CityId", cityId)
-        Dim ds As DataSet = New W23ACDALC.BaseDALC(CompanyID).GetData(cmd, BrasatiaException.BrasatiaException.getNewObject())
-        If ds Is Nothing OrElse ds.Tables.Count = 0 OrElse ds.Tables(0).Rows.Count = 0 Then Return ""
-        Return NullToString(ds.Tables(0).Rows(0)(0))
+        Dim query As New Generic.Dictionary(Of String, String)
+        query.Add("City", "SELECT CityId, CityName FROM City")
+        Dim ds As DataSet = New W23ACDALC.BaseDALC(CompanyID).GetData(query, BrasatiaException.BrasatiaException.getNewObject())
+        If ds Is Nothing OrElse ds.Tables("City") Is Nothing Then Return ""
+        Dim rows() As DataRow = ds.Tables("City").Select("CityId = " & cityId)
+        If rows.Length = 0 Then Return ""
+        Return NullToString(rows(0)("CityName"))
     End Function
 
     ''' <summary>The post code by its id: no table holds post codes, so it is "".</summary>

@@ -20,10 +20,10 @@ Partial Public Class frm_ShareIncreaseDecrease
         Friend Const [IncreaseOrDecreaseValStr] As String = ""
         Friend Const [InsertButtonText] As String = ""
         Friend Const [MeetingDateStr] As String = ""
-        Friend Const [MessageBoxButtonOK] As String = ""
-        Friend Const [MessageBoxIconError] As String = ""
-        Friend Const [MessageBoxIconInformation] As String = ""
-        Friend Const [MessageBoxIconWarning] As String = ""
+        Friend Const [MessageBoxButtonOK] As MessageBoxButtons = MessageBoxButtons.OK
+        Friend Const [MessageBoxIconError] As MessageBoxIcon = MessageBoxIcon.Error
+        Friend Const [MessageBoxIconInformation] As MessageBoxIcon = MessageBoxIcon.Information
+        Friend Const [MessageBoxIconWarning] As MessageBoxIcon = MessageBoxIcon.Warning
         Friend Const [NumberStr] As String = ""
         Friend Const [OneConst] As String = ""
         Friend Const [PaidUpCapStr] As String = ""

@@ -27,6 +27,11 @@ Public Module StateCountry
         Return If(state, "")
     End Function
 
+    ''' <summary>The company screens' name for a state: the name of the state with this id.</summary>
+    Public Function GetProvinceName(ByVal provinceId As Integer) As String
+        Return GetStateName(provinceId)
+    End Function
+
     ''' <summary>The id (as text) of the state with this name, ignoring case; "0" when not listed.</summary>
     Public Function GetStateCode(ByVal stateName As String) As String
         Dim i As Integer = Array.FindIndex(StateNames, Function(s) String.Equals(s, If(stateName, "").Trim, StringComparison.OrdinalIgnoreCase))
@@ -51,7 +56,7 @@ Public Module StateCountry
 
     ''' <summary>The rows of the country code master, or Nothing when it can't be read.</summary>
     Private Function CountryRows() As DataRowCollection
-        Dim ds As DataSet = New XmlStructureMas_BLL().GetData_CountryCodeMaster()
+        Dim ds As DataSet = New W23ACBLL.XmlStructureMas_BLL().GetData_CountryCodeMaster()
         If ds Is Nothing OrElse ds.Tables("Country_Code_Master") Is Nothing Then Return Nothing
         Return ds.Tables("Country_Code_Master").Rows
     End Function
@@ -83,6 +88,11 @@ Public Module StateCountry
             If String.Equals(NullToString(r("Field10")).Trim, If(countryName, "").Trim, StringComparison.OrdinalIgnoreCase) Then Return NullToString(r("id"))
         Next
         Return "0"
+    End Function
+
+    ''' <summary>The import screens' name for the same lookup: the id (as text) of the country with this name.</summary>
+    Public Function GetCountryID(ByVal countryName As String) As String
+        Return GetCountryCode(countryName)
     End Function
 
     ''' <summary>Lists the countries in the combo; a WebCombo gets each country's id in ItemData.</summary>

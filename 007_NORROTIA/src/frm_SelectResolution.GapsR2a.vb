@@ -1,0 +1,28 @@
+' Names frm_PanelleftMinut uses for this dialog's result (round 2, r2a): joins to pm_Change, pm_RP_Name, pm_RP_ID
+' (as frm_SelectResolution.GapsR2b.vb does for frm_Panelleft).
+Partial Class frm_SelectResolution
+
+    ''' <summary>True once a resolution was picked (pm_Change).</summary>
+    Friend Property IsSelected As Boolean
+        Get
+            Return pm_Change
+        End Get
+        Set(ByVal value As Boolean)
+            pm_Change = value
+        End Set
+    End Property
+
+    ''' <summary>The picked resolution's name (pm_RP_Name).</summary>
+    Friend ReadOnly Property SelectedTitle As String
+        Get
+            Return pm_RP_Name
+        End Get
+    End Property
+
+    ''' <summary>The picked resolution's id (pm_RP_ID).</summary>
+    Friend ReadOnly Property SelectedResolutionID As Integer
+        Get
+            Return pm_RP_ID
+        End Get
+    End Property
+End Class
