@@ -18,6 +18,13 @@ Partial Class ClsSh3
             Return M_APP_NAME
         End Get
     End Property
+    ' With a tree and a last row index: keeps one template row marked arg1 per data row (rows
+    ' 0..arg3) and removes the rest. With a node: writes the value as the node's text.
     Friend Sub ReplaceBookmark(ByVal arg1 As Object, ByVal arg2 As Object, Optional ByVal arg3 As Object = Nothing)
+        If TypeOf arg2 Is Net.Sgoliver.NRtfTree.Core.RtfTree Then
+            NRtfTreeUtil.DeleteRow(CStr(arg1), DirectCast(arg2, Net.Sgoliver.NRtfTree.Core.RtfTree), CInt(If(arg3, -1)))
+        Else
+            NRtfTreeUtil.SetNodeText(arg1, arg2)
+        End If
     End Sub
 End Class

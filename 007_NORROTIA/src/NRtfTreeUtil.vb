@@ -16,6 +16,14 @@ Friend Class NRtfTreeUtil
         Public Overrides Function ToString() As String
             Return Text
         End Function
+        ''' <summary>Cells with the same text are one key (Clschar counts rows by their first cell).</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Dim other As RtfCell = TryCast(obj, RtfCell)
+            Return other IsNot Nothing AndAlso other.Text = Text
+        End Function
+        Public Overrides Function GetHashCode() As Integer
+            Return Text.GetHashCode()
+        End Function
     End Class
 
     Private Shared Function IsKey(ByVal n As RtfTreeNode, ByVal key As String) As Boolean

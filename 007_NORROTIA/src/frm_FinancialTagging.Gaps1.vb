@@ -113,8 +113,10 @@ Partial Class frm_FinancialTagging
             If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
             Return Val(s)
         End Function
-        Public Shared Function DatabaseValue(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' A grid cell value as stored: Nothing and DBNull give "".
+        Public Shared Function DatabaseValue(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return CStr(value)
         End Function
         Public Shared Function SQLValue(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
@@ -208,11 +210,15 @@ Partial Class frm_FinancialTagging
     End Class
     Friend NotInheritable Class WIA_Common
         Public NotInheritable Class clsString
-            Public Shared Function GetString(ParamArray args() As Object) As Object
-                Return If(args.Length > 0, args(0), Nothing)
+            ' A cell value as text: Nothing and DBNull give "".
+            Public Shared Function GetString(ByVal value As Object) As String
+                If value Is Nothing OrElse IsDBNull(value) Then Return ""
+                Return CStr(value)
             End Function
-            Public Shared Function CStrSql(ParamArray args() As Object) As Object
-                Return If(args.Length > 0, args(0), Nothing)
+            ' A text put between quotes in a filter or SQL literal: each quote doubled.
+            Public Shared Function CStrSql(ByVal value As Object) As String
+                If value Is Nothing OrElse IsDBNull(value) Then Return ""
+                Return CStr(value).Replace("'", "''")
             End Function
         End Class
     End Class
@@ -329,11 +335,13 @@ Partial Class frm_FinancialTagging
             If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
             Return CStr(args(0))
         End Function
-        Public Shared Function ReadFile(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The whole file, read into memory.
+        Public Shared Function ReadFile(ByVal fi As System.IO.FileInfo) As Byte()
+            Return System.IO.File.ReadAllBytes(fi.FullName)
         End Function
-        Public Shared Function getFilePath(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The file's full path.
+        Public Shared Function getFilePath(ByVal fi As System.IO.FileInfo) As String
+            Return fi.FullName
         End Function
     End Class
     Friend Col_Amt0 As Object
@@ -536,8 +544,10 @@ Partial Class frm_FinancialTagging
     Friend COLUMN_NATURE As Object
     Friend FINANCIAL_REPORT_REL_TABLE As Object
     Friend Relat_Refer As Object
-    Friend Function EscapeFilterValue(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A value put between quotes in a DataTable filter: each quote doubled.
+    Friend Function EscapeFilterValue(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value).Replace("'", "''")
     End Function
     Friend FINANCIAL_REPORT_REL_FROM As Object
     Friend Sub searchnodebydatetimecalctype(ParamArray args() As Object)
@@ -622,8 +632,15 @@ Partial Class frm_FinancialTagging
     Friend fcTimeCal As String
     Friend Sub searchnodebytimecalctype(ParamArray args() As Object)
     End Sub
-    Friend Function FormatAmount(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' An amount typed in the grid as a number: thousands separators dropped, "(x)" read as -x, empty as 0.
+    Friend Function FormatAmount(ByVal text As String) As Double
+        If text Is Nothing Then Return 0
+        Dim t As String = text.Replace(",", "").Trim
+        Dim negative As Boolean = t.StartsWith("(") AndAlso t.EndsWith(")")
+        If negative Then t = t.Substring(1, t.Length - 2)
+        Dim d As Double
+        If Not Double.TryParse(t, System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.InvariantCulture, d) Then Return 0
+        Return If(negative, -d, d)
     End Function
     Friend CCAddNotationOnNow As Object
     Friend ConstZeroValue As Object
@@ -853,8 +870,9 @@ Partial Class frm_FinancialTagging
     Friend DblColumn_YearPriorValue As Object
     Friend Sub Update_recordFootNotes(ParamArray args() As Object)
     End Sub
-    Friend Function check_func(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The footnote entry check before its insert; the callers show no rule to check, so it passes.
+    Friend Function check_func() As Boolean
+        Return True
     End Function
     Friend int_userId As Object
     Friend str_Caption As Object

@@ -50,7 +50,7 @@ Partial Public Class frm_Form5
     Friend __na8d5dd63fba471ebcb1f3e8f As New Label
     Friend __na8e774a529ecac8cd402f402 As New Label
     Friend __naa891924644baa2b5f8d6179 As New Label
-    Friend __nabaf3907d9d8ae0f0abff3e5 As Object
+    Friend __nabaf3907d9d8ae0f0abff3e5 As New GroupBox
     Friend __nad406961a6518e07ac4e4003 As Object
     Friend __nae73cbf5ed35a09a919057d9 As New Label
     Friend __nb0dc5c381a7c21a3fa9fdc2b As New Label
@@ -85,6 +85,22 @@ Partial Public Class frm_Form5
     Friend WithEvents chkItem6 As New WebControl.WebCheckBox
     Friend WithEvents chkItem7 As New WebControl.WebCheckBox
     Friend WithEvents chkItem8 As New WebControl.WebCheckBox
+
+    ''' <summary>
+    ''' Saves one answer whose control type the pieces do not fix: it goes to the overload for the
+    ''' control it is at run time (picker, radio, combo or text box); any other control saves nothing.
+    ''' </summary>
+    Private Sub clr(ByVal elm As Label, ByVal ctl As Object)
+        If TypeOf ctl Is DateTimePicker Then
+            clr(elm, DirectCast(ctl, DateTimePicker))
+        ElseIf TypeOf ctl Is RadioButton Then
+            clr(elm, DirectCast(ctl, RadioButton))
+        ElseIf TypeOf ctl Is WebControl.WebCombo Then
+            clr(elm, DirectCast(ctl, WebControl.WebCombo))
+        ElseIf TypeOf ctl Is TextBox Then
+            clr(elm, DirectCast(ctl, TextBox))
+        End If
+    End Sub
 
     ''' <summary>The save: clx gathers every answer and runs the single Insert.</summary>
     Private Sub SaveData()

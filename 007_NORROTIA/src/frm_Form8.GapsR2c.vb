@@ -108,6 +108,20 @@ Partial Public Class frm_Form8
         End If
     End Sub
 
+    ''' <summary>
+    ''' Restores one answer whose control type the pieces do not fix: it goes to the overload for the
+    ''' control it is at run time (picker, combo or text box); any other control is left alone.
+    ''' </summary>
+    Private Sub dgu(ByVal lbl As Label, ByVal ctl As Object)
+        If TypeOf ctl Is DateTimePicker Then
+            dgu(lbl, DirectCast(ctl, DateTimePicker))
+        ElseIf TypeOf ctl Is WebControl.WebCombo Then
+            dgu(lbl, DirectCast(ctl, WebControl.WebCombo))
+        ElseIf TypeOf ctl Is TextBox Then
+            dgu(lbl, DirectCast(ctl, TextBox))
+        End If
+    End Sub
+
     ''' <summary>The three-argument restore call of dhj: no overload shows what it fills, so it restores nothing.</summary>
     Private Sub dgu(ByVal lbl As Label, ByVal first As Object, ByVal second As Object)
     End Sub

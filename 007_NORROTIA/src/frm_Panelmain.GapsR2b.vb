@@ -15,6 +15,13 @@ Partial Public Class frm_Panelmain
         End Get
     End Property
 
+    ''' <summary>The document tabs (frm_Minutes selects them before showing the panel).</summary>
+    Friend ReadOnly Property GetTag As TabControl
+        Get
+            Return tbcDocsCont
+        End Get
+    End Property
+
     ''' <summary>The report-tree panel; no file holds such a form, so none is ever open.</summary>
     Private frm_Advtree_Pnmain As Object = Nothing
 

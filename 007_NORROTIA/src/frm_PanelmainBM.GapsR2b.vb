@@ -1,7 +1,12 @@
 ' Round 2 (r2b): names other screens give this panel's parts: its document tabs (tbcDocsCont,
-' frm_ExtractMinutBM) and the document control holding the template (XDoc, frm_PanelleftBM).
+' frm_ExtractMinutBM; DocumentPanel, frm_BoardMeeting) and the document control holding the template (XDoc, frm_PanelleftBM).
 Partial Class frm_PanelmainBM
     Friend ReadOnly Property DocTab As TabControl
+        Get
+            Return tbcDocsCont
+        End Get
+    End Property
+    Friend ReadOnly Property DocumentPanel As TabControl
         Get
             Return tbcDocsCont
         End Get
