@@ -3,8 +3,16 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class ClsImportMGT7
     Friend NotInheritable Class fj
-        Public Shared Function aamc(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' Copies the chosen file to the work path (overwriting it); True when the copy was made.
+        Public Shared Function aamc(ByVal sourcePath As String, ByVal targetPath As String) As Boolean
+            Try
+                System.IO.File.Copy(sourcePath, targetPath, True)
+                Return True
+            Catch ex As System.IO.IOException
+                Return False
+            Catch ex As UnauthorizedAccessException
+                Return False
+            End Try
         End Function
     End Class
 End Class

@@ -15,12 +15,14 @@ Partial Class FrmNonIndividual
         Public Shared Function FillQualification(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
-        Public Shared Function FillState(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
-        Public Shared Function FillCountry(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
-        End Function
+        ' Fills a combo with the state names (FillStateCombo).
+        Public Shared Sub FillState(ByVal cmb As ComboBox)
+            FillStateCombo(cmb)
+        End Sub
+        ' Fills a combo with the country names (FillCountryCombo).
+        Public Shared Sub FillCountry(ByVal cmb As ComboBox)
+            FillCountryCombo(cmb)
+        End Sub
     End Class
     Friend NotInheritable Class WebCommon
         Public Shared SubscriberID As Object
@@ -33,11 +35,17 @@ Partial Class FrmNonIndividual
     Friend Sub ClearControls(ParamArray args() As Object)
     End Sub
     Friend NotInheritable Class GeneralMaster
-        Public Shared Function getCountryName(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The country name for a stored country (id or name).
+        Public Shared Function getCountryName(ByVal country As Object) As String
+            If country Is Nothing OrElse IsDBNull(country) Then Return ""
+            Dim s As String = CStr(country).Trim
+            If IsNumeric(s) Then Return StateCountry.GetCountryName(CInt(s))
+            Return s
         End Function
-        Public Shared Function getStateName(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The state name for a stored state (id or name).
+        Public Shared Function getStateName(ByVal state As Object) As String
+            If state Is Nothing OrElse IsDBNull(state) Then Return ""
+            Return StateCountry.GetStateName(CStr(state).Trim)
         End Function
     End Class
     Friend Sub CleanNonsubcreate(ParamArray args() As Object)
@@ -75,8 +83,10 @@ Partial Class FrmNonIndividual
     Friend Sub UIGetSubscribers(ParamArray args() As Object)
     End Sub
     Friend NotInheritable Class clsComm
-        Public Shared Function IsValidNumber(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' True when the text is a number (e.g. "1500" or "12.5").
+        Public Shared Function IsValidNumber(ByVal text As String) As Boolean
+            Dim d As Double
+            Return text IsNot Nothing AndAlso Double.TryParse(text.Trim, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.InvariantCulture, d)
         End Function
     End Class
     Friend Sub OfficeNoCheck(ParamArray args() As Object)

@@ -2,8 +2,10 @@
 ' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class Frm_Word
-    Friend Function dbgetNURLEditControl(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A value as text; Nothing and DBNull give the default ("" unless one is given).
+    Friend Function dbgetNURLEditControl(ByVal value As Object, Optional ByVal defaultValue As Object = "") As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return If(defaultValue Is Nothing, "", CStr(defaultValue))
+        Return CStr(value)
     End Function
     Friend NotInheritable Class DocumentContainer1
         Public Shared Function OnResize(ParamArray args() As Object) As Object
@@ -27,8 +29,10 @@ Partial Class Frm_Word
         Public Shared FormAudtComments As Object
         Public Shared MainForm As Object
     End Class
-    Friend Function ClearTagHtml(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The text of an HTML fragment: each tag replaced by the given text (removed by default).
+    Friend Function ClearTagHtml(ByVal value As Object, Optional ByVal replacement As String = "") As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return System.Text.RegularExpressions.Regex.Replace(CStr(value), "<[^>]*>", If(replacement, ""))
     End Function
     Friend NotInheritable Class HTMLEditorControl1
         Public Shared BodyHtml As Object
@@ -42,8 +46,9 @@ Partial Class Frm_Word
         End Class
     End Class
     Friend NotInheritable Class DBa
-        Public Shared Function GetCurrentYear(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The financial year the program works in.
+        Public Shared Function GetCurrentYear() As Integer
+            Return FinYear
         End Function
         Public Shared Connstr As Object
         Public Shared MsgCaption As Object
@@ -63,13 +68,16 @@ Partial Class Frm_Word
     Friend xrow As AdvancedDataGridView.TreeGridNode
     Friend Sub Fill_Data(ParamArray args() As Object)
     End Sub
-    Friend Function ReplaceEntitiesInHtml(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' HTML entities (&amp;, &lt;, &#160; ...) turned back into their characters.
+    Friend Function ReplaceEntitiesInHtml(ByVal text As String) As String
+        Return System.Net.WebUtility.HtmlDecode(If(text, ""))
     End Function
     Friend Sub btn_save_Click(ParamArray args() As Object)
     End Sub
-    Friend Function dbReplaceQuote(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A value put between quotes in a filter: each quote doubled.
+    Friend Function dbReplaceQuote(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value).Replace("'", "''")
     End Function
     ' Puts the edited text of a bookmark into its row of the tagging tree (cell 9 holds the html).
     Friend Sub UpdateDataFromWord(ByVal node As AdvancedDataGridView.TreeGridNode, ByVal html As String, ByVal tagId As Object)
@@ -87,8 +95,9 @@ Partial Class Frm_Word
     End Sub
     Friend Sub dbUpdateAccountValue(ParamArray args() As Object)
     End Sub
-    Friend Function fxFileToByte(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The whole file, read into memory.
+    Friend Function fxFileToByte(ByVal fi As System.IO.FileInfo) As Byte()
+        Return System.IO.File.ReadAllBytes(fi.FullName)
     End Function
     Friend Sub CloseControl(ParamArray args() As Object)
     End Sub

@@ -771,8 +771,7 @@ Partial Class frm_FinancialParameNew
         Me.Controls.Add(Me.rdo_noncontrolinter)
         Me.rdo_noncontrolinf = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rdo_noncontrolinf)
-        Me.ObJc = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.ObJc)
+        Me.ObJc = New System.Windows.Forms.Form()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents btn_confirm As System.Windows.Forms.Button
@@ -881,5 +880,5 @@ Partial Class frm_FinancialParameNew
     Friend WithEvents rdo_paydividenett As WebControl.WebRadioButton
     Friend WithEvents rdo_noncontrolinter As WebControl.WebRadioButton
     Friend WithEvents rdo_noncontrolinf As WebControl.WebRadioButton
-    Friend WithEvents ObJc As WebControl.WebTextBox
+    Friend WithEvents ObJc As System.Windows.Forms.Form
 End Class

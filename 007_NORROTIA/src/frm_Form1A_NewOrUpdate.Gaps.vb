@@ -4,7 +4,9 @@
 Partial Class frm_Form1A_NewOrUpdate
     Friend MDI_FormList As Object
     Friend message_titel As Object
-    Friend Function CheckStatu(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A stored status as a number (empty gives 0).
+    Friend Function CheckStatu(ByVal status As Object) As Double
+        If status Is Nothing OrElse IsDBNull(status) Then Return 0
+        Return Val(CStr(status))
     End Function
 End Class

@@ -2032,11 +2032,11 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.n0c5490ca2f6d61c2d410e790)
         Me.ne7cf46a078fed4fafd0b5e3a = New WebControl.WebTextBox()
         Me.Controls.Add(Me.ne7cf46a078fed4fafd0b5e3a)
-        Me.n2b4c342f5433ebe591a1da77 = New WebControl.WebCheckBox()
+        Me.n2b4c342f5433ebe591a1da77 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.n2b4c342f5433ebe591a1da77)
-        Me.nca358758f6d27e6cf4527293 = New WebControl.WebTextBox()
+        Me.nca358758f6d27e6cf4527293 = New WebControl.WebCombo()
         Me.Controls.Add(Me.nca358758f6d27e6cf4527293)
-        Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebTextBox()
+        Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebCombo()
         Me.Controls.Add(Me.n57a811f1ed181bb2fd2786c1)
         Me.ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
         Me.Controls.Add(Me.ne8546cc76760ca144478fd5a)
@@ -2395,9 +2395,9 @@ Partial Public Class frm_Form23
     Friend WithEvents n421dd6c30feb9149b349ae67 As WebControl.WebCheckBox
     Friend WithEvents n0c5490ca2f6d61c2d410e790 As WebControl.WebCombo
     Friend WithEvents ne7cf46a078fed4fafd0b5e3a As WebControl.WebTextBox
-    Friend WithEvents n2b4c342f5433ebe591a1da77 As WebControl.WebCheckBox
-    Friend WithEvents nca358758f6d27e6cf4527293 As WebControl.WebTextBox
-    Friend WithEvents n57a811f1ed181bb2fd2786c1 As WebControl.WebTextBox
+    Friend WithEvents n2b4c342f5433ebe591a1da77 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents nca358758f6d27e6cf4527293 As WebControl.WebCombo
+    Friend WithEvents n57a811f1ed181bb2fd2786c1 As WebControl.WebCombo
     Friend WithEvents ne8546cc76760ca144478fd5a As WebControl.WebTextBox
     Friend WithEvents n2d88972e9536ba54deed37db As WebControl.WebTextBox
     Friend WithEvents n067dba1d4cb3765f24fcd163 As WebControl.WebTextBox

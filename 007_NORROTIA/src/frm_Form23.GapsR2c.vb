@@ -95,6 +95,13 @@ Partial Public Class frm_Form23
         ' Nothing more is stored once the filing has its ID.
     End Sub
 
+    ''' <summary>The liquidator list frm_AddLiquidator works on (it is opened with this list's selected index).</summary>
+    Friend ReadOnly Property lvw_List As ListView
+        Get
+            Return lvw_LiquidatorChar
+        End Get
+    End Property
+
     ''' <summary>The message-box caption of the MGT business layer.</summary>
     Private NotInheritable Class MgtBLL
         Public Shared ReadOnly Property MessageBoxCaption As String

@@ -145,7 +145,7 @@ Partial Class frm_Form5
     Friend WithEvents __naf6e7a8f6997348343d9e0e7 As WebControl.WebCheckBox
     Friend WithEvents __nce43ee4403938454977cd110 As WebControl.WebCheckBox
     Friend WithEvents __n9eefa461c6e7babd740914c9 As WebControl.WebCheckBox
-    Friend WithEvents __n5ea6d85d0fbe5fe428c0ac09 As WebControl.WebCheckBox
+    Friend WithEvents __n5ea6d85d0fbe5fe428c0ac09 As WebControl.WebRadioButton
     Friend WithEvents __n332078622e9d44ebffd2e1df As WebControl.WebTextBox
     Friend WithEvents __n5ef358b2b0d9ec7733f53e68 As WebControl.WebTextBox
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
@@ -1697,7 +1697,7 @@ Partial Class frm_Form5
         Me.Controls.Add(Me.__nce43ee4403938454977cd110)
         Me.__n9eefa461c6e7babd740914c9 = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.__n9eefa461c6e7babd740914c9)
-        Me.__n5ea6d85d0fbe5fe428c0ac09 = New WebControl.WebCheckBox()
+        Me.__n5ea6d85d0fbe5fe428c0ac09 = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.__n5ea6d85d0fbe5fe428c0ac09)
         Me.__n332078622e9d44ebffd2e1df = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__n332078622e9d44ebffd2e1df)
@@ -1996,13 +1996,13 @@ Partial Class frm_Form5
         Me.Controls.Add(Me.dateTimePicker1)
         Me.dateTimePicker7 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dateTimePicker7)
-        Me.__na7f9045547466ec8dd4ae6db = New WebControl.WebCheckBox()
+        Me.__na7f9045547466ec8dd4ae6db = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.__na7f9045547466ec8dd4ae6db)
-        Me.__n2aebe12132ddb192f4a5160f = New WebControl.WebCheckBox()
+        Me.__n2aebe12132ddb192f4a5160f = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.__n2aebe12132ddb192f4a5160f)
-        Me.__n6d2bae4fd9f6892ec95bdbc8 = New WebControl.WebCheckBox()
+        Me.__n6d2bae4fd9f6892ec95bdbc8 = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.__n6d2bae4fd9f6892ec95bdbc8)
-        Me.__n05565904fe65aa6c49626e54 = New WebControl.WebCheckBox()
+        Me.__n05565904fe65aa6c49626e54 = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.__n05565904fe65aa6c49626e54)
         Me.__naa885d1d2fc9879a4af1d726 = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.__naa885d1d2fc9879a4af1d726)
@@ -2156,10 +2156,10 @@ Partial Class frm_Form5
     Friend WithEvents RadioButton6 As WebControl.WebRadioButton
     Friend WithEvents dateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents dateTimePicker7 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents __na7f9045547466ec8dd4ae6db As WebControl.WebCheckBox
-    Friend WithEvents __n2aebe12132ddb192f4a5160f As WebControl.WebCheckBox
-    Friend WithEvents __n6d2bae4fd9f6892ec95bdbc8 As WebControl.WebCheckBox
-    Friend WithEvents __n05565904fe65aa6c49626e54 As WebControl.WebCheckBox
+    Friend WithEvents __na7f9045547466ec8dd4ae6db As WebControl.WebRadioButton
+    Friend WithEvents __n2aebe12132ddb192f4a5160f As WebControl.WebRadioButton
+    Friend WithEvents __n6d2bae4fd9f6892ec95bdbc8 As WebControl.WebRadioButton
+    Friend WithEvents __n05565904fe65aa6c49626e54 As WebControl.WebRadioButton
     Friend WithEvents __naa885d1d2fc9879a4af1d726 As WebControl.WebCheckBox
     Friend WithEvents __n34d9ef9208d1b26bc3c7c614 As WebControl.WebTextBox
     Friend WithEvents cboItem1 As WebControl.WebCombo

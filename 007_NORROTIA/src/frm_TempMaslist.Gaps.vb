@@ -16,8 +16,10 @@ Partial Class frm_TempMaslist
     Friend frm_leftMinut As frm_PanelleftMinut
     Friend frm_Rright As frm_RightPanel
     Friend TABLE_W23AC_WORD_TEMPLATE_MASTER As Object
-    Friend Function DDUW(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A stored value as list text: Nothing and DBNull give "".
+    Friend Function DDUW(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return CStr(value)
     End Function
     Friend COLUMN_TemplateName As Object
     Friend COLUMN_FlagN3 As Object

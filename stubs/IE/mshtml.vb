@@ -56,6 +56,11 @@ Namespace mshtml
 
         Public Sub close()
         End Sub
+
+        ''' <summary>A WinForms browser's page as the MSHTML document the code reads: its address, no elements.</summary>
+        Public Shared Widening Operator CType(ByVal d As System.Windows.Forms.HtmlDocument) As HTMLDocument
+            Return New HTMLDocument() With {.url = If(d Is Nothing OrElse d.Url Is Nothing, "about:blank", d.Url.ToString())}
+        End Operator
     End Class
 
     Public Class IHTMLElementCollection

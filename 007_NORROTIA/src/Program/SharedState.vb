@@ -4,6 +4,13 @@
 ''' </summary>
 Public Module SharedState
 
+    ' The name of the user who logged in (A.dv.curruser).
+    Public ReadOnly Property CurrentUserName As String
+        Get
+            Return A.dv.curruser
+        End Get
+    End Property
+
     ' Every message box carries the program's name as its title.
     Public ReadOnly Property MsgTitle As String
         Get

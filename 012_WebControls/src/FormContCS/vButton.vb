@@ -81,6 +81,16 @@ Namespace FormContCS
 
         Public Property AutoSyncDropDownMenu() As Boolean
 
+        ''' <summary>The menu shown under the button when it is clicked.</summary>
+        Public Property DropDownMenu() As ContextMenuStrip
+            Get
+                Return Me.ContextMenuStrip
+            End Get
+            Set(ByVal value As ContextMenuStrip)
+                Me.ContextMenuStrip = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
             If Me.ContextMenuStrip IsNot Nothing Then

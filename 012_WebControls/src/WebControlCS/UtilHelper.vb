@@ -177,12 +177,8 @@ Namespace WebControlCS
             Return FormatDate(value)
         End Function
 
-        ''' <summary>The date as yyyy/MM/dd, so that dates compare in text order.</summary>
-        Public Shared Function Dateformatarea(ByVal value As Object) As String
-            Dim d As Date? = ToDateOrNothing(value)
-            If Not d.HasValue Then Return ""
-            Return d.Value.ToString("yyyy/MM/dd", CultureInfo.InvariantCulture)
-        End Function
+        ''' <summary>The date format yyyy/MM/dd, so that dates written with it compare in text order.</summary>
+        Public Const Dateformatarea As String = "yyyy/MM/dd"
 
         ''' <summary>Day, month and year parts joined into dd/MM/yyyy; "" when a part is missing.</summary>
         Public Shared Function Combinedate(ByVal day As Object, ByVal month As Object, ByVal year As Object) As String

@@ -193,6 +193,16 @@ Namespace My.Resources
     End Module
 
     Friend NotInheritable Class icons
+        Friend Shared ReadOnly Property add_file() As System.Drawing.Bitmap
+            Get
+                Return BlankPicture.Blank()
+            End Get
+        End Property
+        Friend Shared ReadOnly Property EditDoc() As System.Drawing.Bitmap
+            Get
+                Return BlankPicture.Blank()
+            End Get
+        End Property
         Friend Shared ReadOnly Property Down() As System.Drawing.Bitmap
             Get
                 Return BlankPicture.Blank()
