@@ -49,6 +49,10 @@ Namespace Global.A
     End Module
 
     Partial Friend Module dv
+        Friend Function vpf(ByVal code As Object) As String
+            Return ""
+        End Function
+
         Friend Function vpb(ByVal n As Integer) As String
             Return ""
         End Function

@@ -170,7 +170,28 @@ Namespace Global
                     Return NORROTIA.M_APP_NAME
                 End Get
             End Property
+
+            ''' <summary>
+            ''' Fills the combo with the enum's names, from the value start on, each name's value kept in
+            ''' ItemData; with no such value the combo holds the notFound text.
+            ''' </summary>
+            Public Sub FillEnumComboS(ByVal enumType As Type, ByVal start As Integer, ByVal notFound As String, ByVal suffix As String, ByVal combo As WebControl.WebCombo)
+                combo.Items.Clear()
+                combo.ItemData.Clear()
+                For Each value As Integer In [Enum].GetValues(enumType)
+                    If value >= start Then
+                        combo.Items.Add([Enum].GetName(enumType, value))
+                        combo.ItemData.Add(value)
+                    End If
+                Next
+                If combo.Items.Count = 0 Then combo.Items.Add(notFound)
+            End Sub
         End Class
+
+        ''' <summary>The countries of the liquidator's address; no file holds the list, so it has none.</summary>
+        Public Enum EnumUabId
+            None = 0
+        End Enum
 
     End Class
 

@@ -75,7 +75,7 @@ Namespace WebControlCS
             Return Math.Round(Val(value), digits, MidpointRounding.AwayFromZero)
         End Function
 
-        Public Shared Function p_aa_Dr(ByVal value As Object) As Integer
+        Public Shared Function p_aa_Dr(ByVal value As Object) As Object
             Return CInt(Val(value))
         End Function
 
