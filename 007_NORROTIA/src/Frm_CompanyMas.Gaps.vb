@@ -118,11 +118,11 @@ Partial Class Frm_CompanyMas
     Private _CoCode As Object
     Private _Ds As DataSet
     Private _Ent As Object
-    Private _Frm_Ent As Object
-    Private _dv As Object
+    Private ReadOnly _Frm_Ent As New CompanyFormLists()
+    Private ReadOnly _dv As New CompanyFormLists()
     Private c_right As Object
     Private clscontrol As Object
-    Private cmbPartnerState As Object
+    Private cmbPartnerState As New WebControl.WebCombo
     Private Sub fillcontrols1()
     End Sub
     Private lng_code As Object
@@ -171,5 +171,29 @@ Partial Class Frm_CompanyMas
     Friend Class frm_Importoption
         Inherits Form
         Public Importtype As String = ""
+    End Class
+
+    ''' <summary>The form's size and the country and state lists of its address combos.</summary>
+    Private NotInheritable Class CompanyFormLists
+        Public Sub SetFormSize(ByVal frm As Form)
+            Brasatia.Web.WebUtil23AC.SetFormProperties(frm)
+        End Sub
+
+        Public Sub FillCountryList(ByVal cmb As ComboBox)
+            StateCountry.FillCountryCombo(cmb)
+        End Sub
+
+        Public Sub FillStateList(ByVal cmb As ComboBox)
+            StateCountry.FillStateCombo(cmb)
+        End Sub
+
+        ' The name itself: set as SelectedItem, it picks the list item of that name.
+        Public Function FillCountry(ByVal name As String) As Object
+            Return name
+        End Function
+
+        Public Function FillState(ByVal name As String) As Object
+            Return name
+        End Function
     End Class
 End Class
