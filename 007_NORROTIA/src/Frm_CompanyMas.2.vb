@@ -105,7 +105,7 @@ Partial Public Class Frm_CompanyMas
     ''' Chooses which lookup to run. The own CIN field wins: if txtCINNo holds any non-blank text,
     ''' txtCinPartner is never checked.
     ''' </summary>
-    Private Sub CIN_PreFill(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosing, Me.KeyDown, btnPreFill.Click, BackgroundWorker1.RunWorkerCompleted, BackgroundWorker1.DoWork, txtCinPartner.KeyPress
+    Private Sub CIN_PreFill(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreFill.Click
         If txtCINNo.Text.Trim.Length > _Ent.GC_Num_VALUE_ZERO Then
             ' The trimmed length must equal pMaxCIN exactly. A value one character short or long
             ' gets focus and a message instead of a lookup.
@@ -136,7 +136,7 @@ Partial Public Class Frm_CompanyMas
     ''' <summary>
     ''' Fetches company details for txtCINNo and copies them onto the form.
     ''' </summary>
-    Private Sub GetFromCIN() Handles cmbPartnerCountry.SelectedIndexChanged
+    Private Sub GetFromCIN()
         Dim _Authcapital As Object, _Noofmember As Object
         frm_wait = New frm_wait
         Dim _oPreFill As CompanyPrefill

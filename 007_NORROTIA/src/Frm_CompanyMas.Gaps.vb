@@ -117,7 +117,7 @@ Partial Class Frm_CompanyMas
     End Function
     Private _CoCode As Object
     Private _Ds As DataSet
-    Private _Ent As Object
+    Private ReadOnly _Ent As New CompanyEntity()
     Private ReadOnly _Frm_Ent As New CompanyFormLists()
     Private ReadOnly _dv As New CompanyFormLists()
     Private c_right As Object
@@ -171,6 +171,38 @@ Partial Class Frm_CompanyMas
     Friend Class frm_Importoption
         Inherits Form
         Public Importtype As String = ""
+    End Class
+
+    ''' <summary>The values the form's group, CIN and status code reads: the group master's table and
+    ''' column names, the CIN length, and the texts of its combos and messages.</summary>
+    Private NotInheritable Class CompanyEntity
+        Public ReadOnly GC_Num_VALUE_ZERO As Integer = 0
+        ' Texts that nothing holds are values the code hides: "" in their place.
+        Public ReadOnly GC_Txt_CONST_NIL As String = ""
+        ' The table and columns of GroupMaster_BLL.GroupMaster_GetData (GroupMaster_DALC.GetData_GMast).
+        Public ReadOnly ptable_Name As String = "GroupMaster"
+        Public ReadOnly pGroupMaster_name As String = "GroupName"
+        Public ReadOnly pGroupMaster_code As String = "Id"
+        ' A CIN is 21 characters.
+        Public ReadOnly pMaxCIN As Integer = 21
+        Public ReadOnly ptan As Integer = 0
+        Public ReadOnly ptxt_TAN_1 As String = ""
+        Public ReadOnly ptxt_TAN_2 As String = ""
+        Public ReadOnly ptxt_TAN_3 As String = ""
+        Public ReadOnly ptxt_MSG_005 As String = ""
+        Public ReadOnly ptxt_COMBO_SELECT As String = ""
+
+        Public ReadOnly Property ptitle_Information As String
+            Get
+                Return MsgTitle
+            End Get
+        End Property
+
+        ''' <summary>The value as text; "" for Nothing or DBNull.</summary>
+        Public Function StringToString(ByVal value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            Return value.ToString
+        End Function
     End Class
 
     ''' <summary>The form's size and the country and state lists of its address combos.</summary>
