@@ -119,11 +119,14 @@ Public Class CompanyMaster
                                                         'Insert Company Details
                                                         Dim objCompDetailMaster As ComDetailMaster
                                                         objCompDetailMaster = New ComDetailMaster(ilCompany)
+                                                        ' The details start at item 3 (after the company, login
+                                                        ' and assessee rows), and ComDetailMaster.Insert returns
+                                                        ' True when it rolled back.
                                                         ' The file copy is outside the database transaction,
                                                         ' so when the detail insert fails the freshly copied
                                                         ' file is deleted here. The rollback in Finally then
                                                         ' removes the three organisation rows.
-                                                        If objCompDetailMaster.Insert(alist_Company, objException) Then
+                                                        If Not objCompDetailMaster.Insert(alist_Company.GetRange(3, alist_Company.Count - 3), objException) Then
                                                             objException.Message = DatabaseSetup.MESSAGE_SUCCESS
                                                         Else
                                                             DeleteEmptyOrganisation(ilCompany)
@@ -228,7 +231,7 @@ Public Class CompanyMaster
                                                         'Insert Company Details
                                                         Dim objCompDetailMaster As ComDetailMaster
                                                         objCompDetailMaster = New ComDetailMaster(ilCompany)
-                                                        If objCompDetailMaster.Insert(alist_Company, objException) Then
+                                                        If Not objCompDetailMaster.Insert(alist_Company.GetRange(3, alist_Company.Count - 3), objException) Then
                                                             objException.Message = DatabaseSetup.MESSAGE_SUCCESS
                                                         Else
                                                             DeleteEmptyOrganisation(ilCompany)
@@ -285,19 +288,18 @@ Public Class CompanyMaster
     ''' CreateDatabase
     ''' </summary>
     Private Function CreateDatabase(ByVal ilCompEntity As Integer) As Boolean
-        ' Copies the template file to a per-company file in DBPath and overwrites any file already
-        ' there with that name. On failure it records the reason in objException.DatabaseError and
+        ' Copies the database at DBPath, the template every company starts from, to a per-company
+        ' file beside it and overwrites any file already there with that name. On failure it records the reason in objException.DatabaseError and
         ' returns False, so objException must already be set.
         Dim bReturn As Boolean = True
 
         Try
-            ' Example: DBPath "C:\Data", template "T.mdb" and company 12 copy C:\Data\T.mdb to
-            ' C:\Data\ followed by DBComp & "12.mdb". The Exists check gives the readable "File
-            ' Not Exist" error instead of a copy exception.
-            If System.IO.File.Exists(DatabaseSetup.DBPath & "\" & DatabaseSetup.DBTemplate) Then
+            ' Example: DBPath "C:\Data\T.mdb" and company 12 copy it to C:\Data\T.mdb12.mdb. The
+            ' Exists check gives the readable "File Not Exist" error instead of a copy exception.
+            If System.IO.File.Exists(DatabaseSetup.DBPath) Then
                 ' Passing True as the overwrite argument means a stale file left by an earlier
                 ' company with the same id is replaced rather than causing an IOException.
-                System.IO.File.Copy(DatabaseSetup.DBPath & "\" & DatabaseSetup.DBTemplate, DatabaseSetup.DBPath & "\" & DatabaseSetup.DBComp & ilCompEntity & ".mdb", True)
+                System.IO.File.Copy(DatabaseSetup.DBPath, DatabaseSetup.DBPath & ilCompEntity & ".mdb", True)
             Else
                 objException.DatabaseError = "File Not Exist"
                 objException.Message = DatabaseSetup.MESSAGE_FAILED
@@ -320,8 +322,8 @@ Public Class CompanyMaster
         ' cleanup will miss the file. Delete errors are ignored, leaving the already-failed result
         ' unchanged.
         Try
-            If File.Exists(DatabaseSetup.DBPath & "\" & DatabaseSetup.DBComp & ilNewOrgId & ".mdb") Then
-                File.Delete(DatabaseSetup.DBPath & "\" & DatabaseSetup.DBComp & ilNewOrgId & ".mdb")
+            If File.Exists(DatabaseSetup.DBPath & ilNewOrgId & ".mdb") Then
+                File.Delete(DatabaseSetup.DBPath & ilNewOrgId & ".mdb")
             End If
 
         Catch ae As Exception
@@ -411,8 +413,8 @@ Public Class CompanyMaster
     ''' get company and login info together
     ''' </summary>
     Public Function GetDataCompanyLogin() As DataSet
-        ' Returns the whole company, login and assessee-link tables, each DataTable named by its
-        ' own table constant. On any failure the DataSet comes back empty.
+        ' Returns the companies and users in the columns the login reads, and the assessee-link
+        ' table, each DataTable named by its own constant. On any failure the DataSet comes back empty.
         Dim objConnect As New ConClass(DatabaseSetup.DBOrganisation)
         Dim ds_GetDetails As New DataSet
         Dim sCmd As OleDbCommand
@@ -425,11 +427,11 @@ Public Class CompanyMaster
             If objConnect.Open Then
                 sCmd = New OleDbCommand()
                 'Company
-                alist_Tables.Add(ComapnyMaster_Table)
-                alist_TableNames.Add(ComapnyMaster_Table)
+                alist_Tables.Add("SELECT id AS COCODE, CompanyName AS COMPCODE, id AS PATCODE FROM " & ComapnyMaster_Table)
+                alist_TableNames.Add(CompanyLogin_Table)
                 'Login
-                alist_Tables.Add(Login_Table)
-                alist_TableNames.Add(Login_Table)
+                alist_Tables.Add("SELECT a.AssesseeID AS COCODE, l.LoginName AS USERCODE, l.LoginPassword AS [PASSWORD] FROM " & Login_Table & " l INNER JOIN " & Login_Assessee_Table & " a ON a.LoginID = l.id")
+                alist_TableNames.Add(UsersLogin_Table)
                 'Login Assessee
                 alist_Tables.Add(Login_Assessee_Table)
                 alist_TableNames.Add(Login_Assessee_Table)

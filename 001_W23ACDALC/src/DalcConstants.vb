@@ -43,6 +43,9 @@ Friend Module DalcConstants
     ' Tables
     Public Const ComapnyMaster_Table As String = "CompanyList"
     Public Const Login_Table As String = "Login"
+    ' The tables the login screen reads from GetDataCompanyLogin.
+    Public Const CompanyLogin_Table As String = "COMPANY"
+    Public Const UsersLogin_Table As String = "Users"
     Public Const Login_Assessee_Table As String = "Assessee"
     Public Const Assessee_Table As String = "Assessee"
     Public Const User_Registration_Table As String = "User_Registration"

@@ -54,7 +54,7 @@ Partial Class MdiMain
     Friend Function GetCompCount() As String
         Return ""
     End Function
-    Friend Const gFinWiseNo As String = ""
+    Friend Const gFinWiseNo As Integer = 0
     Friend Sub Gform3B(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
     End Sub
     Friend gstrAppHelpFiles As Object

@@ -12,6 +12,15 @@ Namespace Global.System.Data.OleDb
 
         Private m_ConnectionString As String = ""
         Friend Inner As SqliteConnection
+        ' Access locks pages, so a second connection may write to the file while a first holds a
+        ' transaction; SQLite locks the whole file. A connection opened on the same thread while
+        ' another holds a transaction on that file therefore works inside that connection.
+        Private Shared ReadOnly s_InTransaction As New Dictionary(Of String, SqliteConnection)
+        Private m_Borrowed As Boolean
+
+        Private Shared Function TransactionKey(ByVal file As String) As String
+            Return Threading.Thread.CurrentThread.ManagedThreadId & "|" & file.ToLowerInvariant()
+        End Function
 
         Public Sub New()
         End Sub
@@ -49,12 +58,19 @@ Namespace Global.System.Data.OleDb
             If file.Length = 0 Then Throw New ArgumentException("The connection string names no Data Source.")
             AccessFunctions.RegisterAll()
             If Not IO.File.Exists(file) Then CreateFromScript(file)
+            SyncLock s_InTransaction
+                m_Borrowed = s_InTransaction.TryGetValue(TransactionKey(file), Inner)
+            End SyncLock
+            If m_Borrowed Then Return
             Inner = New SqliteConnection("Data Source=" & file & ";Version=3;")
             Inner.Open()
         End Sub
 
         Public Sub Close()
-            If Inner IsNot Nothing Then
+            If m_Borrowed Then
+                Inner = Nothing
+                m_Borrowed = False
+            ElseIf Inner IsNot Nothing Then
                 Inner.Close()
                 Inner.Dispose()
                 Inner = Nothing
@@ -67,8 +83,22 @@ Namespace Global.System.Data.OleDb
 
         Public Function BeginTransaction() As OleDbTransaction
             If State <> ConnectionState.Open Then Throw New InvalidOperationException("The connection is not open.")
-            Return New OleDbTransaction(Me, Inner.BeginTransaction())
+            Dim tran As New OleDbTransaction(Me, Inner.BeginTransaction())
+            If Not m_Borrowed Then
+                tran.Key = TransactionKey(DataSource)
+                SyncLock s_InTransaction
+                    s_InTransaction(tran.Key) = Inner
+                End SyncLock
+            End If
+            Return tran
         End Function
+
+        Friend Shared Sub EndTransaction(ByVal key As String)
+            If key Is Nothing Then Return
+            SyncLock s_InTransaction
+                s_InTransaction.Remove(key)
+            End SyncLock
+        End Sub
 
         Public Function CreateCommand() As OleDbCommand
             Return New OleDbCommand("", Me)
@@ -145,6 +175,7 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly m_Connection As OleDbConnection
         Friend Inner As SqliteTransaction
+        Friend Key As String
 
         Friend Sub New(ByVal connection As OleDbConnection, ByVal inner As SqliteTransaction)
             m_Connection = connection
@@ -158,14 +189,17 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Sub Commit()
+            OleDbConnection.EndTransaction(Key)
             Inner.Commit()
         End Sub
 
         Public Sub Rollback()
+            OleDbConnection.EndTransaction(Key)
             Inner.Rollback()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            OleDbConnection.EndTransaction(Key)
             Inner.Dispose()
         End Sub
     End Class

@@ -168,5 +168,32 @@ Namespace Bll
             Assert.Equal(1, form.Rows.Count)
             Assert.Equal("Pune", CStr(form.Rows(0)("DataInput")))
         End Sub
+
+        <Fact>
+        Public Sub CompanySavedAsFrmCompanyMasDoesIsOfferedAtLoginWithItsUser()
+            Dim bll As New W23ACBLL.CompanyMaster
+            bll.Data_CompanyList.DisplayName = "Acme"
+            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.AddCompanyList()
+            bll.Data_Login.LoginName = "admin"
+            bll.Data_Login.LoginPassword = "secret"
+            bll.AddLogin()
+            bll.Data_CompanyMaster.CompanyCIN = "U12345MH2020PTC123456"
+            bll.AddCompanyMaster()
+            bll.AddRegisterofficeAdd()
+            bll.AddCorporateofficeAdd()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(ex), Why(ex))
+
+            ' What frm_LogIN lists and checks the user against.
+            Dim ds = New W23ACBLL.CompanyMaster().GetDataCompanyLogin()
+            Dim company = ds.Tables("COMPANY").Rows
+            Assert.Equal(1, company.Count)
+            Assert.Equal("Acme Private Limited", CStr(company(0)("COMPCODE")))
+            Dim users = ds.Tables("Users").Select("COCODE = " & CStr(company(0)("COCODE")))
+            Assert.Single(users)
+            Assert.Equal("admin", CStr(users(0)("USERCODE")))
+            Assert.Equal("secret", CStr(users(0)("PASSWORD")))
+        End Sub
     End Class
 End Namespace
