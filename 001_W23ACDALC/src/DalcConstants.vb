@@ -41,7 +41,7 @@ Friend Module DalcConstants
     Public Const FORMAT23AC_FYEAR As Integer = 2014
 
     ' Tables
-    Public Const ComapnyMaster_Table As String = "CompanyList"
+    Public Const ComapnyMaster_Table As String = "comaster"
     Public Const Login_Table As String = "Login"
     ' The tables the login screen reads from GetDataCompanyLogin.
     Public Const CompanyLogin_Table As String = "COMPANY"
@@ -362,7 +362,7 @@ Namespace DALC
         Public Const WSA160_Company As String = "CompanyMaster"
         Public Const Query_Form12 As String = "select * from Form32"
         Public Const WSForm12 As String = "Form12"
-        Public Const sel_ClientMst As String = "select * from CompanyList"
+        Public Const sel_ClientMst As String = "select * from comaster"
         Public Const wsclientMst As String = "ClientMst"
         Public Const sel_Sett As String = "select * from FormatSetting"
         Public Const wssett As String = "Setting"

@@ -70,8 +70,8 @@ Partial Public Class DatabaseSetup
     Public Const FldFrom3_ID As String = "Section_30A"
     Public Const SqlQry_IncomeTaxNo As String = "select * from IncomeTaxNo"
     Public Const IncomeTaxNo As String = "IncomeTaxNo"
-    Public Const SqlQry_CompanyName As String = "select * from CompanyList"
-    Public Const PrintColNameInMST_TAB1 As String = "CompanyList"
+    Public Const SqlQry_CompanyName As String = "select * from comaster"
+    Public Const PrintColNameInMST_TAB1 As String = "comaster"
     Public Const tbltds_Company_Profile As String = "select * from Company_Profile"
     Public Const pan As String = "Company_Profile"
 End Class

@@ -25,11 +25,11 @@ Partial Public Class MdiMain
     Private WarningData As DataSet
 
     ''' <summary>
-    ''' Because of its Handles clause, this runs on Load and also on FormClosing,
+    ''' Because of its Handles clause, this runs on Load and also on
     ''' bkwNetSignal.DoWork and bkwStatus.RunWorkerCompleted. Each run sets the title and menus,
     ''' then loads settings, runs frmLoad, shows the pop-up and may launch an external program.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, MyBase.Load, bkwNetSignal.DoWork, bkwStatus.RunWorkerCompleted
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, bkwNetSignal.DoWork, bkwStatus.RunWorkerCompleted
         System.Windows.Forms.Application.EnableVisualStyles()
         Me.WindowState = FormWindowState.Maximized
         Try

@@ -7,12 +7,10 @@ Partial Class MdiMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub phd() Handles Me.FormClosing, MyBase.Load, bkwDowloadDVD.DoWork, worebackofmsg.RunWorkerCompleted
+    Private Sub phd()
         ' Builds the whole window from scratch: every field below gets a new object, so after a
-        ' run all menu, timer and worker references point to fresh instances. The Handles clause
-        ' names four events with different argument types, yet the Sub takes no parameters; Visual
-        ' Basic's relaxed delegate conversion accepts this and drops the sender and event
-        ' arguments. DebuggerStepThrough makes the debugger step over this body instead of into
+        ' run all menu, timer and worker references point to fresh instances. The constructor
+        ' runs it once. DebuggerStepThrough makes the debugger step over this body instead of into
         ' it. The container created here owns components given to it, and disposing it disposes
         ' them.
         Me.components = New System.ComponentModel.Container()

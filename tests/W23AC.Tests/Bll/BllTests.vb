@@ -184,6 +184,8 @@ Namespace Bll
             bll.AddCorporateofficeAdd()
             Dim ex = BrasatiaException.BrasatiaException.getNewObject()
             Assert.True(bll.Insert(ex), Why(ex))
+            ' What frm_Splash asks before it opens the company master.
+            Assert.True(New W23ACBLL.CompanyMaster().CheckCompanyExist())
 
             ' What frm_LogIN lists and checks the user against.
             Dim ds = New W23ACBLL.CompanyMaster().GetDataCompanyLogin()
