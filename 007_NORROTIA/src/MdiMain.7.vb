@@ -429,7 +429,7 @@ Partial Public Class MdiMain
     ''' Focuses a live fb_MBP1 instead of building another one. ITRRIT_Form1 runs only when the
     ''' reference is Nothing or disposed.
     ''' </summary>
-    Private Sub ITRRIT_Form1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ITRRIT_Form1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FormNoMBP1ToolStripMenuItem1.Click
         If fb_MBP1 Is Nothing Then
             ITRRIT_Form1()
         ElseIf fb_MBP1.IsDisposed = True Then
