@@ -294,6 +294,7 @@ Partial Public Class Frm_CompanyMas
         If arObjCompanyMaster.Insert(Wex) = True Then
             ' Called only after a successful insert.
             DirectoryAdd_fun()
+            New_Record = True
 
             fn.Close()
             Dim w As New WaitCursor

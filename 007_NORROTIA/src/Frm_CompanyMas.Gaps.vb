@@ -112,8 +112,17 @@ Partial Class Frm_CompanyMas
         Public Shared FILTER_END As Object
         Public Shared EDIT_TEXT As Object
     End Class
+    ''' <summary>A new company needs its name, display name, user name and password; the first one
+    ''' missing gets the focus and Save stops there.</summary>
     Private Function Validate_Data() As Object
-        Return Nothing
+        For Each c As Control In New Control() {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password}
+            If bEditFlag = False AndAlso c.Text.Trim.Length = 0 Then
+                MessageBox.Show(c.Name & " ?", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                c.Focus()
+                Return False
+            End If
+        Next
+        Return True
     End Function
     Private _CoCode As Object
     Private _Ds As DataSet
@@ -127,7 +136,55 @@ Partial Class Frm_CompanyMas
     End Sub
     Private lng_code As Object
     Private msg_title_validation As Object
+    ''' <summary>The on-load fill (LoadData): the country and state lists of the registered and corporate
+    ''' addresses that Save_Data reads.</summary>
     Private Sub osd()
+        _dv.FillCountryList(WebCombo_Reg_Country)
+        _dv.FillCountryList(WebCombo_Corp_Country)
+        _dv.FillStateList(WebCombo_Reg_State)
+        _dv.FillStateList(WebCombo_Corp_State)
+    End Sub
+
+    ''' <summary>The company count that decides whether closing the screen ends the program (no
+    ''' company yet and none saved).</summary>
+    Private Sub CountCompanies(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim dsList As DataSet = New W23ACBLL.CompanyMaster().GetDataCompanyLogin()
+        If dsList IsNot Nothing AndAlso dsList.Tables("COMPANY") IsNot Nothing Then dncn = dsList.Tables("COMPANY").Rows.Count
+    End Sub
+
+    ''' <summary>The designer gives its controls no place or size, so they would pile up at the
+    ''' top left: each field is set in a flow, with its name beside it, the new-company fields
+    ''' and Save first. Untitled labels and empty frames stay out of the flow.</summary>
+    Private Sub ArrangeFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim first As Control() = {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password, Button_Save}
+        Dim all As New List(Of Control)(first)
+        For Each c As Control In Me.Controls
+            If Array.IndexOf(first, c) < 0 Then all.Add(c)
+        Next
+        ' The designer names no control either: each takes the name of the field that holds it.
+        For Each fi As System.Reflection.FieldInfo In Me.GetType().GetFields(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic)
+            Dim ctl As Control = TryCast(fi.GetValue(Me), Control)
+            If ctl IsNot Nothing AndAlso ctl.Name = "" Then ctl.Name = fi.Name.TrimStart("_"c)
+        Next
+        Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        Me.SuspendLayout()
+        ' A user name and password are kept as typed, the password hidden.
+        WebText_Username.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
+        WebText_Password.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
+        WebText_Password.UseSystemPasswordChar = True
+        For Each c As Control In all
+            Me.Controls.Remove(c)
+            If (TypeOf c Is Label AndAlso c.Text = "") OrElse ((TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl) AndAlso c.Controls.Count = 0) Then Continue For
+            If TypeOf c Is ButtonBase AndAlso c.Text = "" Then c.Text = c.Name
+            Dim cell As New FlowLayoutPanel With {.Width = 310, .Height = 28, .Margin = New Padding(2)}
+            cell.Controls.Add(New Label With {.Text = c.Name, .Width = 140, .AutoEllipsis = True})
+            c.Width = 150
+            cell.Controls.Add(c)
+            pnl.Controls.Add(cell)
+        Next
+        Me.Controls.Add(pnl)
+        Me.Size = New Size(980, 640)
+        Me.ResumeLayout()
     End Sub
     Private Sub osj()
     End Sub
