@@ -96,15 +96,15 @@ Public Class Frm_AutoFilDetaill
         dts = W_AutofillDetail_BLL.GetData(ActionCombo._Save)
         W_AutofillDetail_BLL = Nothing
         If Not dts Is Nothing Then
-            If Not dts.Tables("list_Table") Is Nothing Then
-                If dts.Tables("list_Table").Rows.Count > 0 Then
-                    txt_LblCol.Tag = NullToValue(dts.Tables("list_Table").Rows(0)("KeyID"), "0")
-                    txt_LblCol.Text = CType(NullToValue(dts.Tables("list_Table").Rows(0)("LabelCol"), "0"), String)
-                    txt_Col.Text = CType(NullToValue(dts.Tables("list_Table").Rows(0)("AfterCol"), "0"), String)
+            If Not dts.Tables("Autofill") Is Nothing Then
+                If dts.Tables("Autofill").Rows.Count > 0 Then
+                    txt_LblCol.Tag = NullToValue(dts.Tables("Autofill").Rows(0)("Id"), "0")
+                    txt_LblCol.Text = CType(NullToValue(dts.Tables("Autofill").Rows(0)("LabelCol"), "0"), String)
+                    txt_Col.Text = CType(NullToValue(dts.Tables("Autofill").Rows(0)("AfterCol"), "0"), String)
                     ' A missing flag falls to "0", giving 0 - 1 = -1, which leaves the combo with
                     ' no selection.
-                    cmb_Round.SelectedIndex = CInt(Val(NullToValue(dts.Tables("list_Table").Rows(0)("AutoFillFlag"), "0")) - 1)
-                    txt_Row.Text = CType(NullToValue(dts.Tables("list_Table").Rows(0)("AfterRow"), "0"), String)
+                    cmb_Round.SelectedIndex = CInt(Val(NullToValue(dts.Tables("Autofill").Rows(0)("AutoFillFlag"), "0")) - 1)
+                    txt_Row.Text = CType(NullToValue(dts.Tables("Autofill").Rows(0)("AfterRow"), "0"), String)
                     IsCloseWithoutSaving = 0
                 End If
             End If

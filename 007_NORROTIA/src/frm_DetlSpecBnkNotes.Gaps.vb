@@ -9,7 +9,8 @@ Partial Class frm_DetlSpecBnkNotes
         Return value
     End Function
     Friend gb_Archive As Boolean
-    Friend Const GC_COL_ELEMENTNAME As String = ""
+    ' The element-name column and the table that AOC4_SBN_Dalc.GetData fills.
+    Friend Const GC_COL_ELEMENTNAME As String = "Elementname"
     Friend Const GC_MSG_ENTER_DATA As String = ""
     Friend Const GC_MSG_RCD_SAVED As String = ""
     ' Message boxes carry the program name as their title.
@@ -18,7 +19,7 @@ Partial Class frm_DetlSpecBnkNotes
             Return M_APP_NAME
         End Get
     End Property
-    Friend Const GC_TABLE_DATA As String = ""
+    Friend Const GC_TABLE_DATA As String = "AOC4_SBN"
     Friend NotInheritable Class ModulMain
         Public Shared gfrm_Main As Object
     End Class
@@ -26,7 +27,17 @@ Partial Class frm_DetlSpecBnkNotes
     Friend Sub SetFormHelp(ByVal arg1 As Object)
     End Sub
     Friend NotInheritable Class Variables
-        Public Const gn_fy As String = ""
-        Public Const gs_ConnectionString As String = ""
+        ' The financial year worked on.
+        Public Shared ReadOnly Property gn_fy As Integer
+            Get
+                Return FinYear
+            End Get
+        End Property
+        ' Passed where the BLL takes the company id.
+        Public Shared ReadOnly Property gs_ConnectionString As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
     End Class
 End Class

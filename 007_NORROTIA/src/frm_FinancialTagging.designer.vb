@@ -285,10 +285,13 @@ Partial Class frm_FinancialTagging
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        ' The image strip ships in no resource here, so the names are given only when it holds images.
+        If Me.ImageList1.Images.Count > 3 Then
         Me.ImageList1.Images.SetKeyName(0, "e.gif")
         Me.ImageList1.Images.SetKeyName(1, "e2.gif")
         Me.ImageList1.Images.SetKeyName(2, "l.gif")
         Me.ImageList1.Images.SetKeyName(3, "v.gif")
+        End If
         '
         'Panel5
         '
@@ -651,6 +654,7 @@ Partial Class frm_FinancialTagging
         Me.Controls.Add(Me.btn_Untag)
         Me.btn_Calculate = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Calculate)
+        Me.cms_ribbon = New System.Windows.Forms.ContextMenuStrip()
         Me.mnu_FootNote = New System.Windows.Forms.ToolStripMenuItem()
         Me.cms_ribbon.Items.Add(Me.mnu_FootNote)
         Me.mnu_FootNotePrevious = New System.Windows.Forms.ToolStripMenuItem()
@@ -737,7 +741,6 @@ Partial Class frm_FinancialTagging
         Me.Element = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.tv_elmntval = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tv_elmntval)
-        Me.cms_ribbon = New System.Windows.Forms.ContextMenuStrip()
         Me.mnu_removetag = New System.Windows.Forms.ToolStripMenuItem()
         Me.grpbx_spredsheet = New System.Windows.Forms.GroupBox()
         Me.Controls.Add(Me.grpbx_spredsheet)

@@ -420,9 +420,6 @@ Partial Class frm_SubsidiaryNew
         Me.GroupBox2.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
-        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
-        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader()
-        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
         Me.dlr = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
 
