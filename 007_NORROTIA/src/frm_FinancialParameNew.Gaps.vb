@@ -2,13 +2,20 @@
 ' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_FinancialParameNew
+    ' The tables FinancialParameter_BLL.GetData hands back (FinancialParameters_DALC.GetData names
+    ' them); it brings no company-info or TBRP table, so the lookups in those stay skipped.
     Friend NotInheritable Class cls_FnTable
-        Public Shared FinancialParameter As Object
-        Public Shared CompanyInfo As Object
-        Public Shared TBRP As Object
+        Public Const FinancialParameter As String = "Financial_Parameters"
+        Public Const CompanyInfo As String = "CompanyInfo"
+        Public Const TBRP As String = "TBRP"
     End Class
     Friend NotInheritable Class Ctrl
-        Public Shared vCtrlID As Object
+        ' Passed where the BLL takes the company id.
+        Public Shared ReadOnly Property vCtrlID As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Public Shared Function CmpTypeName(ParamArray args() As Object) As Integer
             ' The record ID kept in a control's Tag: Nothing, DBNull and blank give 0.
             If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
@@ -17,18 +24,24 @@ Partial Class frm_FinancialParameNew
         Public Shared Function DbReadeNull(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
-        Public Shared Fiscal_Year As Object
+        ' The financial year worked on.
+        Public Shared ReadOnly Property Fiscal_Year As Integer
+            Get
+                Return FinYear
+            End Get
+        End Property
     End Class
+    ' Columns of Financial_Parameters (ID, Amount, TagName); the TBRP names have no table here.
     Friend NotInheritable Class cls_FnField
-        Public Shared TagName As Object
-        Public Shared RPTyID As Object
-        Public Shared Amnt As Object
-        Public Shared ID As Object
-        Public Shared RPTyName As Object
+        Public Const TagName As String = "TagName"
+        Public Const RPTyID As String = "RPTyID"
+        Public Const Amnt As String = "Amount"
+        Public Const ID As String = "ID"
+        Public Const RPTyName As String = "RPTyName"
     End Class
     Friend NotInheritable Class cls_FnTBRP
-        Public Shared Amnt As Object
-        Public Shared RPTyName As Object
+        Public Const Amnt As String = "Amount"
+        Public Const RPTyName As String = "RPTyName"
     End Class
     Friend frm_tab5 As frm_FinParameterNew
     Friend tp_balancesheet As Object

@@ -53,7 +53,7 @@ Partial Class frm_FinancialTagging
     ''' Initialize all form controls
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles Me.FormClosing, MyBase.Load, TreeGridView1.MouseClick, TreeGridView1.CellMouseClick, TreeGridView1.CellClick, TreeGridView1.CellBeginEdit, TreeGridView1.KeyDown, TreeGridView1.NodeExpanding, BackgroundWorker1.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim CBalloonToolTip1 As WebControl.CBalloonToolTip
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_FinancialTagging))

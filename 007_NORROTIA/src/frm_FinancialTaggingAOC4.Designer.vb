@@ -4,7 +4,7 @@ Partial Class frm_FinancialTaggingAOC4
 #Region "Windows Form Designer generated code"
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.FormClosing, MyBase.Load, dgr_ThoMo.CellDoubleClick, dgr_ThoMo.MouseClick, dgr_ThoMo.CellMouseClick, dgr_ThoMo.CellBeginEdit, dgr_ThoMo.KeyDown, dgr_ThoMo.NodeExpanding, BackgroundWorker1.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_FinancialTaggingAOC4))
         Dim DataGridViewCellStyle12 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()

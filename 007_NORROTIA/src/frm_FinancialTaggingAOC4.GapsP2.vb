@@ -2,6 +2,8 @@
 ' The named table, column, key and caption values below are values the code hides behind names:
 ' plain stand-ins holding an empty value (0 or "").
 Partial Public Class frm_FinancialTaggingAOC4
+    ' The keys of the content, dimension and facial-item lists (frm_FinancialTaggingAOC4.2.vb) only
+    ' need to differ from one another: each holds its own name.
     Private intCurYear As Integer
     Private intPrevYear As Integer
     Private dsFinancialData As DataSet
@@ -58,7 +60,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Const ClmIndexCY As Integer = 0
     Private Const ClmIndexPY As Integer = 0
     Private Const ClmIndexLabel As Integer = 0
-    Private Const TagAlterNetColor As String = ""
+    Private Const TagAlterNetColor As Boolean = False
     Private Const DefaultFormWidth As Integer = 0
     Private Const DefaultFormHeight As Integer = 0
     Private Const PreviousYear As Integer = 0
@@ -66,54 +68,54 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Const TagCurrentYear As Integer = 0
     Private Const TagPreviousYear As Integer = 0
     Private Const YearLimit As Integer = 0
-    Private Const IsViewContent As String = ""
+    Private Const IsViewContent As Boolean = False
     Private Const PCV765StartYear As Integer = 0
     Private Const LibFinancialDetails As String = ""
     Private Const FD_Year As String = ""
     Private Const FD_Year2 As String = ""
     Private Const ZeroLength As Integer = 0
     Private Const FD_Year3 As String = ""
-    Private Const FinancialTag_ContentNo As Integer = 0
-    Private Const FinancialTag_ContentRef As String = ""
-    Private Const FinancialTag_ContentNameEng As String = ""
-    Private Const FinancialTag_ContentNameBM As String = ""
-    Private Const FinancialTag_MAI_Level As String = ""
-    Private Const FinancialTag_Section As String = ""
-    Private Const FinancialTag_SectionCode As String = ""
-    Private Const FinancialTag_Dimension As String = ""
-    Private Const FinancialTag_FinancialItem_Eng As String = ""
-    Private Const FinancialTag_DisplayNameEng As String = ""
-    Private Const FinancialTag_DisplayNameCts As String = ""
-    Private Const FinancialTag_DisplayNameBM As String = ""
-    Private Const FinancialTag_SortOrder As String = ""
-    Private Const FinancialTag_ContentID_N1 As Integer = 0
-    Private Const FinancialTag_ElementID_N1 As Integer = 0
-    Private Const FinancialTag_ElementName_N1 As String = ""
-    Private Const FinancialTag_DataType_N1 As Integer = 0
-    Private Const FinancialTag_PreferenceLabel_N1 As Integer = 0
-    Private Const FinancialTag_AccountType_N1 As Integer = 0
-    Private Const FinancialTag_AbstractInd_N1 As Integer = 0
+    Private Const FinancialTag_ContentNo As String = "FinancialTag_ContentNo"
+    Private Const FinancialTag_ContentRef As String = "FinancialTag_ContentRef"
+    Private Const FinancialTag_ContentNameEng As String = "FinancialTag_ContentNameEng"
+    Private Const FinancialTag_ContentNameBM As String = "FinancialTag_ContentNameBM"
+    Private Const FinancialTag_MAI_Level As String = "FinancialTag_MAI_Level"
+    Private Const FinancialTag_Section As String = "FinancialTag_Section"
+    Private Const FinancialTag_SectionCode As String = "FinancialTag_SectionCode"
+    Private Const FinancialTag_Dimension As String = "FinancialTag_Dimension"
+    Private Const FinancialTag_FinancialItem_Eng As String = "FinancialTag_FinancialItem_Eng"
+    Private Const FinancialTag_DisplayNameEng As String = "FinancialTag_DisplayNameEng"
+    Private Const FinancialTag_DisplayNameCts As String = "FinancialTag_DisplayNameCts"
+    Private Const FinancialTag_DisplayNameBM As String = "FinancialTag_DisplayNameBM"
+    Private Const FinancialTag_SortOrder As String = "FinancialTag_SortOrder"
+    Private Const FinancialTag_ContentID_N1 As String = "FinancialTag_ContentID_N1"
+    Private Const FinancialTag_ElementID_N1 As String = "FinancialTag_ElementID_N1"
+    Private Const FinancialTag_ElementName_N1 As String = "FinancialTag_ElementName_N1"
+    Private Const FinancialTag_DataType_N1 As String = "FinancialTag_DataType_N1"
+    Private Const FinancialTag_PreferenceLabel_N1 As String = "FinancialTag_PreferenceLabel_N1"
+    Private Const FinancialTag_AccountType_N1 As String = "FinancialTag_AccountType_N1"
+    Private Const FinancialTag_AbstractInd_N1 As String = "FinancialTag_AbstractInd_N1"
     Private Const DisplayLabelChangeYear As Integer = 0
-    Private Const FinancialTag_DisplayLabel_N1 As Integer = 0
-    Private Const FinancialTag_DisplayLabelold_N1 As Integer = 0
-    Private Const FinancialTag_SNNo_N1 As Integer = 0
-    Private Const FinancialTag_ERNo_N1 As Integer = 0
-    Private Const FinancialTag_ElementID_DIM As String = ""
-    Private Const FinancialTag_ElementName_DIM As String = ""
-    Private Const AOC_Dimension2107 As Integer = 0
+    Private Const FinancialTag_DisplayLabel_N1 As String = "FinancialTag_DisplayLabel_N1"
+    Private Const FinancialTag_DisplayLabelold_N1 As String = "FinancialTag_DisplayLabelold_N1"
+    Private Const FinancialTag_SNNo_N1 As String = "FinancialTag_SNNo_N1"
+    Private Const FinancialTag_ERNo_N1 As String = "FinancialTag_ERNo_N1"
+    Private Const FinancialTag_ElementID_DIM As String = "FinancialTag_ElementID_DIM"
+    Private Const FinancialTag_ElementName_DIM As String = "FinancialTag_ElementName_DIM"
+    Private Const AOC_Dimension2107 As String = "AOC_Dimension2107"
     Private Const AOC_DimensionAB200827_NAME As String = ""
-    Private Const AOC_Dimension2109 As Integer = 0
+    Private Const AOC_Dimension2109 As String = "AOC_Dimension2109"
     Private Const AOC_DimensionABL200827_NAME As String = ""
-    Private Const AOC_Dimension2007 As Integer = 0
-    Private Const AOC_Dimension2009 As Integer = 0
-    Private Const FinancialTag_HiddenInfo As String = ""
-    Private Const FinancialTag_LinkInfo As String = ""
-    Private Const FinancialTag_SmallNoSingleDecimal As String = ""
-    Private Const FinancialTag_SmallNo2Decimal As String = ""
-    Private Const FinancialTag_SmallNo8DigitDecimal As String = ""
-    Private Const FinancialTag_Text As String = ""
-    Private Const FinancialTag_AmountDecimal As String = ""
-    Private Const FinancialTag_PercentForDecimal As String = ""
+    Private Const AOC_Dimension2007 As String = "AOC_Dimension2007"
+    Private Const AOC_Dimension2009 As String = "AOC_Dimension2009"
+    Private Const FinancialTag_HiddenInfo As String = "FinancialTag_HiddenInfo"
+    Private Const FinancialTag_LinkInfo As String = "FinancialTag_LinkInfo"
+    Private Const FinancialTag_SmallNoSingleDecimal As String = "FinancialTag_SmallNoSingleDecimal"
+    Private Const FinancialTag_SmallNo2Decimal As String = "FinancialTag_SmallNo2Decimal"
+    Private Const FinancialTag_SmallNo8DigitDecimal As String = "FinancialTag_SmallNo8DigitDecimal"
+    Private Const FinancialTag_Text As String = "FinancialTag_Text"
+    Private Const FinancialTag_AmountDecimal As String = "FinancialTag_AmountDecimal"
+    Private Const FinancialTag_PercentForDecimal As String = "FinancialTag_PercentForDecimal"
     Private Const LibAutofillDetails As String = ""
     Private Const AF_Column As String = ""
     Private Const AF_Row As String = ""
