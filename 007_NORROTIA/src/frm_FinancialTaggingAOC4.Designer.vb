@@ -4,7 +4,7 @@ Partial Class frm_FinancialTaggingAOC4
 #Region "Windows Form Designer generated code"
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.FormClosing, MyBase.Load, dgr_ThoMo.CellDoubleClick, dgr_ThoMo.MouseClick, dgr_ThoMo.CellMouseClick, dgr_ThoMo.CellBeginEdit, dgr_ThoMo.KeyDown, dgr_ThoMo.NodeExpanding, BackgroundWorker1.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_FinancialTaggingAOC4))
         Dim DataGridViewCellStyle12 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
@@ -15,32 +15,52 @@ Partial Class frm_FinancialTaggingAOC4
         Me.TLBenh2 = New System.Windows.Forms.TableLayoutPanel()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.SpltC2 = New System.Windows.Forms.SplitContainer()
+        Me.GrpBox3 = New System.Windows.Forms.GroupBox()
         Me.Spreadsheet_ThuyetMinh = New AxMicrosoft.Office.Interop.Owc11.AxSpreadsheet()
+        Me.dgr_ThoMo = New AdvancedDataGridView.TreeGridView()
         Me.treeGridColumn2 = New AdvancedDataGridView.TreeGridColumn()
         Me.ms_tm = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.code = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.un_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.btn_Ok = New System.Windows.Forms.Button()
+        Me.lbl_TG = New System.Windows.Forms.Label()
         Me.WebTextBox1 = New WebControl.WebTextBox()
         Me.cmb_tagtype = New WebControl.WebCombo()
+        Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.btn_ImportCoa = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btn_CTR = New System.Windows.Forms.Button()
+        Me.btn_EditTemplate = New System.Windows.Forms.Button()
         Me.label14 = New System.Windows.Forms.Label()
         Me.label13 = New System.Windows.Forms.Label()
+        Me.lblMasothue = New System.Windows.Forms.Label()
         Me.label9 = New System.Windows.Forms.Label()
+        Me.Lbl_kxv = New System.Windows.Forms.Label()
+        Me.btn_First = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
         Me.Col_ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_Name = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_TagName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Col_TagValue = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.con_Tagthuyetminh = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.TagTheoChiTieu_Item = New System.Windows.Forms.ToolStripMenuItem()
         Me.tỷGiáGhiChúTiêuChuẩnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TạoMớiTenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_Add_mst = New System.Windows.Forms.ToolStripMenuItem()
         Me.TagTheoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóaThẻToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GhiChiTietToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.XóaToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.TạoMớiTenToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.optMenuRightTagDinhNghia = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnu_xoaTagDN = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnu_dinhnghiatag = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
         Me.GradientPanel1.SuspendLayout()
         Me.TLBenh2.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
@@ -221,10 +241,13 @@ Partial Class frm_FinancialTaggingAOC4
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        ' The image strip ships in no resource here, so the names are given only when it holds images.
+        If Me.ImageList1.Images.Count > 3 Then
         Me.ImageList1.Images.SetKeyName(0, "he_thong")
         Me.ImageList1.Images.SetKeyName(1, "nhom")
         Me.ImageList1.Images.SetKeyName(2, "chi_tieu")
         Me.ImageList1.Images.SetKeyName(3, "chi_tieu_bosung")
+        End If
         '
         'Panel3
         '
@@ -636,6 +659,7 @@ Partial Class frm_FinancialTaggingAOC4
         Me.m_Exit = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.m_Exit)
         Me.mnu_Tag = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CtxMenuXBRL = New System.Windows.Forms.ContextMenuStrip()
         Me.CtxMenuXBRL.Items.Add(Me.mnu_Tag)
         Me.mnu_AddSameRuleToNext = New System.Windows.Forms.ToolStripMenuItem()
         Me.CtxMenuXBRL.Items.Add(Me.mnu_AddSameRuleToNext)
@@ -803,7 +827,6 @@ Partial Class frm_FinancialTaggingAOC4
         Me.Description = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.tgvMain = New AdvancedDataGridView.TreeGridView()
         Me.Controls.Add(Me.tgvMain)
-        Me.CtxMenuXBRL = New System.Windows.Forms.ContextMenuStrip()
         Me.mnuAddDefinition = New System.Windows.Forms.ToolStripMenuItem()
         Me.gpbExcel = New System.Windows.Forms.GroupBox()
         Me.Controls.Add(Me.gpbExcel)
