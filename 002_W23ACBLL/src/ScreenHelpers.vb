@@ -81,7 +81,21 @@ End Class
 
 ''' <summary>The MDI window and the user level of the XML screens; the caller sets them.</summary>
 Public NotInheritable Class one_user
-    Public Shared Mymdi As System.Windows.Forms.Form
+    Private Shared _Mymdi As System.Windows.Forms.Form
+    ''' <summary>Until the caller sets it, the program's open MDI window.</summary>
+    Public Shared Property Mymdi As System.Windows.Forms.Form
+        Get
+            If _Mymdi Is Nothing Then
+                For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                    If f.IsMdiContainer Then Return f
+                Next
+            End If
+            Return _Mymdi
+        End Get
+        Set(ByVal value As System.Windows.Forms.Form)
+            _Mymdi = value
+        End Set
+    End Property
     Public Shared User_level1 As Integer
 End Class
 

@@ -114,7 +114,7 @@ Partial Public Class formAOC4
     ''' Runs on form load, on key presses in the form or the first grid, and as bwExcel's background
     ''' work, and each path hands xFormDBEventHandler to the form's UI thread.
     ''' </summary>
-    Private Sub formBAS2_FormDBEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles MyBase.Load, bwExcel.DoWork
+    Private Sub formBAS2_FormDBEventHandler(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, bwExcel.DoWork
         Try
             ' This is true on the bwExcel worker thread, and Invoke then blocks that thread until
             ' the delegate finishes on the UI thread.

@@ -700,6 +700,8 @@ Partial Public Class frm_CertList
         ' Replaces the shared record set on every tick, so the install and removal handlers always
         ' read the latest "certificate" table.
         Me.ds_ListOfAllRecord = objcertific.GetPFXInfo
+        ' As in LoadData: no "pfxinfo" table, no rows to add.
+        If Me.ds_ListOfAllRecord Is Nothing OrElse Me.ds_ListOfAllRecord.Tables("pfxinfo") Is Nothing Then Exit Sub
         For Each objdr As DataRow In Me.ds_ListOfAllRecord.Tables("pfxinfo").Rows
             Try
                 If Not Me.IsCertificateInList(CInt(objdr.Item("Certificate Name"))) Then

@@ -129,9 +129,15 @@ Partial Class frm_GenerateXmlNew
     Private Section382 As Object
     Private Section383 As Object
     Friend NotInheritable Class Srch
-        Public Shared Cin As Object
-        Public Shared Function FinYearId(ParamArray args() As Object) As Object
-            Return Nothing
+        ' The company worked on.
+        Public Shared ReadOnly Property Cin As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
+        ' The financial year worked on.
+        Public Shared Function FinYearId() As Integer
+            Return FinYear
         End Function
     End Class
     Private Sub UpdateGridviewCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object)
@@ -192,8 +198,8 @@ Partial Class frm_GenerateXmlNew
     Private __nef6cbd2161eaea7943ce8693 As Object
     Private __nf028317dba283095d41cf211 As Object
     Private __nf898c58a70e17247525fa315 As Object
-    Private cmbApprovalStatus As Object
-    Private cmbFormStatus As Object
+    Friend WithEvents cmbApprovalStatus As New ComboBox
+    Friend WithEvents cmbFormStatus As New ComboBox
     Private ctlCompany14 As Object
     Private ctlCompany14b As Object
     Private ctlCompany15 As Object
@@ -230,7 +236,7 @@ Partial Class frm_GenerateXmlNew
     Private enumJ As Object
     Private enumNonNumeric As Object
     Private enumTrue As Object
-    Private frmid As Object
+    Private frmid As Integer
     Private gDbConnection As Object
     Private Sub getauditordetails(ByVal p1 As Object)
     End Sub
@@ -355,7 +361,15 @@ Partial Class frm_GenerateXmlNew
     End Class
     Private objXLsNewdtblst As Object
     Private objXMLLsNewdt As Object
-    Private parVal As Object
+    ' The common screen set-up and null handling.
+    Private NotInheritable Class parVal
+        Public Shared Sub SetFormStyle(ByVal frm As Form)
+            Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+        End Sub
+        Public Shared Function NullToValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+            Return CheckNullValue(value, defaultValue)
+        End Function
+    End Class
     Private rdoInfo29a As Object
     Private rdoInfo29b As Object
     Private rdoInfo29c As Object
