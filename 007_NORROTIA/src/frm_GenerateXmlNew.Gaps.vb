@@ -1,7 +1,8 @@
 ' Members that the pieces of frm_GenerateXmlNew use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_GenerateXmlNew
-    Private Affixing_Company_Seal_Manually As Object
+    ' The signing positions' texts, as their names read.
+    Private Const Affixing_Company_Seal_Manually As String = "Affixing Company Seal Manually"
     Private ApprovalStatus_In_Progress As Object
     Private CbBcuOption As Object
     Private Function CnvsinglecompTb(ByVal p1 As Object) As Object
@@ -90,10 +91,10 @@ Partial Class frm_GenerateXmlNew
     Friend NotInheritable Class M_SysEntity
         Public Shared MsgBoxPromtMessage As Object
     End Class
-    Private Manual_Sign As Object
+    Private Const Manual_Sign As String = "Manual Sign"
     Private Msg_save As Object
     Private NAME_REP_OBJECTINFOR As Object
-    Private Net_Images_Filing_Electronically_using_digital_Signature_Certificate As Object
+    Private Const Net_Images_Filing_Electronically_using_digital_Signature_Certificate As String = "Net Images Filing Electronically using Digital Signature Certificate"
     Private ObjGenInfldsignPrev As Object
     Private Province As Object
     Private Sub RefreshAuditorControls()
@@ -228,7 +229,7 @@ Partial Class frm_GenerateXmlNew
     Private ctlInfo38 As Object
     Private ctlInfo42 As Object
     Private ctlInfo44 As Object
-    Private e_form_digital_signature_sign As Object
+    Private Const e_form_digital_signature_sign As String = "E-form Digital Signature Sign"
     Private enumAmount1 As Object
     Private enumDescription As Object
     Private enumEmpty As Object
