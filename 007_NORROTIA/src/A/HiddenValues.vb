@@ -25,9 +25,11 @@ Namespace Global.A
     End Module
 
     Partial Friend Module dy
+        ' The financial year worked on: the AOC-4 and MGT-7 screens head their year columns with it
+        ' and with it less one and two.
         Friend ReadOnly Property vxg As String
             Get
-                Return ""
+                Return CStr(Global.NORROTIA.FinYear)
             End Get
         End Property
 
