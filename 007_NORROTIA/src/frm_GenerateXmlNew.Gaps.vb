@@ -1,7 +1,8 @@
 ' Members that the pieces of frm_GenerateXmlNew use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_GenerateXmlNew
-    Private Affixing_Company_Seal_Manually As Object
+    ' The signing positions' texts, as their names read.
+    Private Const Affixing_Company_Seal_Manually As String = "Affixing Company Seal Manually"
     Private ApprovalStatus_In_Progress As Object
     Private CbBcuOption As Object
     Private Function CnvsinglecompTb(ByVal p1 As Object) As Object
@@ -90,10 +91,10 @@ Partial Class frm_GenerateXmlNew
     Friend NotInheritable Class M_SysEntity
         Public Shared MsgBoxPromtMessage As Object
     End Class
-    Private Manual_Sign As Object
+    Private Const Manual_Sign As String = "Manual Sign"
     Private Msg_save As Object
     Private NAME_REP_OBJECTINFOR As Object
-    Private Net_Images_Filing_Electronically_using_digital_Signature_Certificate As Object
+    Private Const Net_Images_Filing_Electronically_using_digital_Signature_Certificate As String = "Net Images Filing Electronically using Digital Signature Certificate"
     Private ObjGenInfldsignPrev As Object
     Private Province As Object
     Private Sub RefreshAuditorControls()
@@ -129,9 +130,15 @@ Partial Class frm_GenerateXmlNew
     Private Section382 As Object
     Private Section383 As Object
     Friend NotInheritable Class Srch
-        Public Shared Cin As Object
-        Public Shared Function FinYearId(ParamArray args() As Object) As Object
-            Return Nothing
+        ' The company worked on.
+        Public Shared ReadOnly Property Cin As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
+        ' The financial year worked on.
+        Public Shared Function FinYearId() As Integer
+            Return FinYear
         End Function
     End Class
     Private Sub UpdateGridviewCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object)
@@ -192,8 +199,8 @@ Partial Class frm_GenerateXmlNew
     Private __nef6cbd2161eaea7943ce8693 As Object
     Private __nf028317dba283095d41cf211 As Object
     Private __nf898c58a70e17247525fa315 As Object
-    Private cmbApprovalStatus As Object
-    Private cmbFormStatus As Object
+    Friend WithEvents cmbApprovalStatus As New ComboBox
+    Friend WithEvents cmbFormStatus As New ComboBox
     Private ctlCompany14 As Object
     Private ctlCompany14b As Object
     Private ctlCompany15 As Object
@@ -222,7 +229,7 @@ Partial Class frm_GenerateXmlNew
     Private ctlInfo38 As Object
     Private ctlInfo42 As Object
     Private ctlInfo44 As Object
-    Private e_form_digital_signature_sign As Object
+    Private Const e_form_digital_signature_sign As String = "E-form Digital Signature Sign"
     Private enumAmount1 As Object
     Private enumDescription As Object
     Private enumEmpty As Object
@@ -230,7 +237,7 @@ Partial Class frm_GenerateXmlNew
     Private enumJ As Object
     Private enumNonNumeric As Object
     Private enumTrue As Object
-    Private frmid As Object
+    Private frmid As Integer
     Private gDbConnection As Object
     Private Sub getauditordetails(ByVal p1 As Object)
     End Sub
@@ -355,7 +362,15 @@ Partial Class frm_GenerateXmlNew
     End Class
     Private objXLsNewdtblst As Object
     Private objXMLLsNewdt As Object
-    Private parVal As Object
+    ' The common screen set-up and null handling.
+    Private NotInheritable Class parVal
+        Public Shared Sub SetFormStyle(ByVal frm As Form)
+            Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)
+        End Sub
+        Public Shared Function NullToValue(ByVal value As Object, ByVal defaultValue As Object) As Object
+            Return CheckNullValue(value, defaultValue)
+        End Function
+    End Class
     Private rdoInfo29a As Object
     Private rdoInfo29b As Object
     Private rdoInfo29c As Object
