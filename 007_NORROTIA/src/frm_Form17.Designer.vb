@@ -603,6 +603,7 @@ Partial Class frm_Form17
         Me.Controls.Add(Me.btnSubmit_prereq)
         Me.tab_main = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tab_main)
+        Me.tab_main.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.TabPage1, Me.TabPage2, Me.TabPage3})
         Me.cbodeSubmissionD0 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.cbodeSubmissionD0)
         Me.ckconfirm = New System.Windows.Forms.DateTimePicker()

@@ -7,10 +7,10 @@ Partial Class frm_Form18
         Return Nothing
     End Function
     Friend NotInheritable Class ConstantsXbrl
-        Public Shared Table_CompanyMaster_Roc As Object
-        Public Shared RowIndex_First As Object
+        Public Shared Table_CompanyMaster_Roc As String = ""
+        Public Shared RowIndex_First As Integer = 0
         Public Shared Column_CompanyMaster_Roc_Roc_Co_Regn_No As Object
-        Public Shared Table_CompanyMaster_value1 As Object
+        Public Shared Table_CompanyMaster_value1 As String = ""
         Public Shared Column_CompanyMaster_Address_ID As Object
         Public Shared Column_IntegerField As Object
         Public Shared Column_CompanyMaster_Pin As Object
@@ -22,18 +22,18 @@ Partial Class frm_Form18
         Public Shared State_MultiRoc4 As Object
         Public Shared State_MultiRoc5 As Object
         Public Shared State_MultiRoc6 As Object
-        Public Shared Table_Form66_Roc As Object
+        Public Shared Table_Form66_Roc As String = ""
         Public Shared Column_Form66_Roc_Roc_Co_Regn_No As Object
         Public Shared Column_Form66_Roc_Roc_Name As Object
         Public Shared Column_CompanyMaster_Roc_Roc_Other As Object
-        Public Shared Table_USERS As Object
+        Public Shared Table_USERS As String = ""
         Public Shared Column_Users_Name1 As Object
         Public Shared Column_Users_Name2 As Object
         Public Shared Column_Users_Name3 As Object
         Public Shared Column_Users_User_ID As Object
-        Public Shared Table_Designation_Master As Object
-        Public Shared Column_Designation_Desig_Name As Object
-        Public Shared Column_Designation_Designation_ID As Object
+        Public Shared Table_Designation_Master As String = W23ACDALC.DatabaseSetup.TranMasTable
+        Public Shared Column_Designation_Desig_Name As String = "Designation"
+        Public Shared Column_Designation_Designation_ID As String = "Id"
         Public Shared KeyCode_Esc As Object
         Public Shared Column_Form66_Roc_Address_ID As Object
         Public Shared [Single] As Object

@@ -1107,6 +1107,7 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.txt_Pa_Pre_Pr_Offer_33)
         Me.TABCON = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.TABCON)
+        Me.TABCON.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.TabPage1, Me.TabPage2, Me.TabPage3, Me.TabPage5})
         Me.txt_Pr_Offer_Pai_Sh_Can_Offer = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_Pr_Offer_Pai_Sh_Can_Offer)
         Me.txt_Pr_Offer_Pai_Sh_Can_Offer_Ind = New WebControl.WebTextBox()

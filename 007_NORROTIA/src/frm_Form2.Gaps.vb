@@ -48,7 +48,7 @@ Partial Class frm_Form2
     Friend __nba2aef4e8af127c8f0356848 As Object
     Friend __n7a4f21b2c6b9c69afb76b227 As Object
     Friend Form2_BLLMgr As W23ACBLL.Form2_BLL
-    Friend DESIGNATION_DTLS_TABLE As Object
+    Friend DESIGNATION_DTLS_TABLE As String = ""
     Friend LBL_APP_TITLE As Object
     Friend Function getValueFromMRM(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)

@@ -38,7 +38,7 @@ Partial Class frm_Form32
     End Sub
     Private Sub Load_RadioHTML()
     End Sub
-    Private MIN_Com As Object
+    Private MIN_Com As Integer = 0
     Private PRETEST_ As Object
     Private PRTOPTION_GW05 As Object
     Private PRTOPTION_GW05_AMEND As Object
@@ -50,10 +50,10 @@ Partial Class frm_Form32
         If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
         Return CStr(p1)
     End Function
-    Private T_Form32 As Object
-    Private T_Form32_Dir As Object
-    Private T_Form32_OthrEntities As Object
-    Private TableComboUser As Object
+    Private T_Form32 As String = ""
+    Private T_Form32_Dir As String = ""
+    Private T_Form32_OthrEntities As String = ""
+    Private TableComboUser As String = ""
     Private WW_UserName As Object
     Private c_FYear As Object
     Private c_Flag_C1 As Object

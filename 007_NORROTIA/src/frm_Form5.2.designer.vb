@@ -2022,6 +2022,7 @@ Partial Class frm_Form5
         Me.Controls.Add(Me.dtpDate10)
         Me.dtpDate11 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtpDate11)
+        Me.TabControl1.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.TabPage1, Me.TabPage2, Me.TabPage3, Me.TabPage4, Me.TabPage5, Me.TabPage6, Me.TabPage7, Me.TabPage13})
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents dtpDate1 As System.Windows.Forms.DateTimePicker

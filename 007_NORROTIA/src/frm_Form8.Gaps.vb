@@ -37,14 +37,15 @@ Partial Class frm_Form8
     Friend TAB_Compl_Yiel As Object
     Friend Titre2 As Object
     Friend VZ As Object
+    ' ConstTable and StringTable hand out values the code hides: plain stand-ins returning 0 and "".
     Friend NotInheritable Class ConstTable
-        Public Shared Function GetInt(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function GetInt(ParamArray args() As Object) As Integer
+            Return 0
         End Function
     End Class
     Friend NotInheritable Class StringTable
-        Public Shared Function GetString(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        Public Shared Function GetString(ParamArray args() As Object) As String
+            Return ""
         End Function
     End Class
     Friend __ncb496541ddb528b03ee3e2b5 As Object

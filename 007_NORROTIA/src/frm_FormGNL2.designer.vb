@@ -140,8 +140,8 @@ Partial Class frm_FormGNL2
         Me.__n4bf5122f344554c53bde2ebb.TabIndex = A.j.re(131400)
         '
         Me.__nb4cc09a903fa62a167ff8ad0.BackColor = System.Drawing.Color.Transparent
-        Me.__nb4cc09a903fa62a167ff8ad0.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(131404), CType(A.j.re(131408), System.Drawing.FontStyle), CType(A.j.re(131412), System.Drawing.GraphicsUnit), CByte(A.j.re(131416)))
-        Me.__nb4cc09a903fa62a167ff8ad0.ImageAlign = CType(A.j.re(131420), System.Drawing.ContentAlignment)
+        Me.__nb4cc09a903fa62a167ff8ad0.Font = HiddenFont(A.k.sj(214836), A.j.aaor(131404), CType(A.j.re(131408), System.Drawing.FontStyle), CType(A.j.re(131412), System.Drawing.GraphicsUnit), CByte(A.j.re(131416)))
+        Me.__nb4cc09a903fa62a167ff8ad0.ImageAlign = HiddenAlignment(A.j.re(131420))
         Me.__nb4cc09a903fa62a167ff8ad0.Location = New System.Drawing.Point(A.j.re(131424), A.j.re(131428))
         Me.__nb4cc09a903fa62a167ff8ad0.Name = A.k.sj(222272)
         Me.__nb4cc09a903fa62a167ff8ad0.Size = New System.Drawing.Size(A.j.re(131432), A.j.re(131436))
@@ -150,7 +150,7 @@ Partial Class frm_FormGNL2
         Me.__nb4cc09a903fa62a167ff8ad0.UseVisualStyleBackColor = A.j.re(131444) <> 0
         '
         Me.__n421dd6c30feb9149b349ae67.AutoSize = A.j.re(131448) <> 0
-        Me.__n421dd6c30feb9149b349ae67.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(131452), CType(A.j.re(131456), System.Drawing.FontStyle), CType(A.j.re(131460), System.Drawing.GraphicsUnit), CByte(A.j.re(131464)))
+        Me.__n421dd6c30feb9149b349ae67.Font = HiddenFont(A.k.sj(214097), A.j.aaor(131452), CType(A.j.re(131456), System.Drawing.FontStyle), CType(A.j.re(131460), System.Drawing.GraphicsUnit), CByte(A.j.re(131464)))
         Me.__n421dd6c30feb9149b349ae67.ForeColor = System.Drawing.Color.Maroon
         Me.__n421dd6c30feb9149b349ae67.Location = New System.Drawing.Point(A.j.re(131468), A.j.re(131472))
         Me.__n421dd6c30feb9149b349ae67.Name = A.k.sj(227071)
@@ -159,9 +159,9 @@ Partial Class frm_FormGNL2
         Me.__n421dd6c30feb9149b349ae67.Tag = A.k.sj(237709)
         Me.__n421dd6c30feb9149b349ae67.Text = A.k.sj(389492)
         '
-        Me.__n58f7b0780592032e4d8602a3.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(131488), CType(A.j.re(131492), System.Drawing.FontStyle), CType(A.j.re(131496), System.Drawing.GraphicsUnit), CByte(A.j.re(131500)))
+        Me.__n58f7b0780592032e4d8602a3.Font = HiddenFont(A.k.sj(214097), A.j.aaor(131488), CType(A.j.re(131492), System.Drawing.FontStyle), CType(A.j.re(131496), System.Drawing.GraphicsUnit), CByte(A.j.re(131500)))
         Me.__n58f7b0780592032e4d8602a3.Image = My.Resources.Report
-        Me.__n58f7b0780592032e4d8602a3.ImageAlign = CType(A.j.re(131504), System.Drawing.ContentAlignment)
+        Me.__n58f7b0780592032e4d8602a3.ImageAlign = HiddenAlignment(A.j.re(131504))
         Me.__n58f7b0780592032e4d8602a3.Location = New System.Drawing.Point(A.j.re(131508), A.j.re(131512))
         Me.__n58f7b0780592032e4d8602a3.Name = A.k.sj(222328)
         Me.__n58f7b0780592032e4d8602a3.Size = New System.Drawing.Size(A.j.re(131516), A.j.re(131520))
@@ -170,7 +170,7 @@ Partial Class frm_FormGNL2
         Me.__n58f7b0780592032e4d8602a3.UseVisualStyleBackColor = A.j.re(131528) <> 0
         '
         Me.__n2b4c342f5433ebe591a1da77.AutoSize = A.j.re(131532) <> 0
-        Me.__n2b4c342f5433ebe591a1da77.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(131536), CType(A.j.re(131540), System.Drawing.FontStyle), CType(A.j.re(131544), System.Drawing.GraphicsUnit), CByte(A.j.re(131548)))
+        Me.__n2b4c342f5433ebe591a1da77.Font = HiddenFont(A.k.sj(214836), A.j.aaor(131536), CType(A.j.re(131540), System.Drawing.FontStyle), CType(A.j.re(131544), System.Drawing.GraphicsUnit), CByte(A.j.re(131548)))
         Me.__n2b4c342f5433ebe591a1da77.ForeColor = System.Drawing.Color.Green
         Me.__n2b4c342f5433ebe591a1da77.Location = New System.Drawing.Point(A.j.re(131552), A.j.re(131556))
         Me.__n2b4c342f5433ebe591a1da77.Margin = New System.Windows.Forms.Padding(A.j.re(131560), A.j.re(131564), A.j.re(131568), A.j.re(131572))
@@ -178,10 +178,10 @@ Partial Class frm_FormGNL2
         Me.__n2b4c342f5433ebe591a1da77.Size = New System.Drawing.Size(A.j.re(131576), A.j.re(131580))
         Me.__n2b4c342f5433ebe591a1da77.TabIndex = A.j.re(131584)
         Me.__n2b4c342f5433ebe591a1da77.Text = A.k.sj(389656)
-        Me.__n2b4c342f5433ebe591a1da77.TextAlign = CType(A.j.re(131588), System.Drawing.ContentAlignment)
+        Me.__n2b4c342f5433ebe591a1da77.TextAlign = HiddenAlignment(A.j.re(131588))
         '
         Me.__nbeead77994cf573341ec17b5.AutoSize = A.j.re(131592) <> 0
-        Me.__nbeead77994cf573341ec17b5.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(131596), CType(A.j.re(131600), System.Drawing.FontStyle), CType(A.j.re(131604), System.Drawing.GraphicsUnit), CByte(A.j.re(131608)))
+        Me.__nbeead77994cf573341ec17b5.Font = HiddenFont(A.k.sj(214836), A.j.aaor(131596), CType(A.j.re(131600), System.Drawing.FontStyle), CType(A.j.re(131604), System.Drawing.GraphicsUnit), CByte(A.j.re(131608)))
         Me.__nbeead77994cf573341ec17b5.ForeColor = System.Drawing.Color.Green
         Me.__nbeead77994cf573341ec17b5.Location = New System.Drawing.Point(A.j.re(131612), A.j.re(131616))
         Me.__nbeead77994cf573341ec17b5.Margin = New System.Windows.Forms.Padding(A.j.re(131620), A.j.re(131624), A.j.re(131628), A.j.re(131632))
@@ -268,7 +268,7 @@ Partial Class frm_FormGNL2
         Me.__nad406961a6518e07ac4e4003.TabIndex = A.j.re(131804)
         '
         Me.__ne8546cc76760ca144478fd5a.AutoSize = A.j.re(131808) <> 0
-        Me.__ne8546cc76760ca144478fd5a.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(131812), CType(A.j.re(131816), System.Drawing.FontStyle), CType(A.j.re(131820), System.Drawing.GraphicsUnit), CByte(A.j.re(131824)))
+        Me.__ne8546cc76760ca144478fd5a.Font = HiddenFont(A.k.sj(214097), A.j.aaor(131812), CType(A.j.re(131816), System.Drawing.FontStyle), CType(A.j.re(131820), System.Drawing.GraphicsUnit), CByte(A.j.re(131824)))
         Me.__ne8546cc76760ca144478fd5a.Location = New System.Drawing.Point(A.j.re(131828), A.j.re(131832))
         Me.__ne8546cc76760ca144478fd5a.Name = A.k.sj(389894)
         Me.__ne8546cc76760ca144478fd5a.Size = New System.Drawing.Size(A.j.re(131836), A.j.re(131840))
@@ -277,7 +277,7 @@ Partial Class frm_FormGNL2
         Me.__ne8546cc76760ca144478fd5a.Text = A.k.sj(389940)
         '
         Me.__n988af319139bfea146ca2abd.AutoSize = A.j.re(131848) <> 0
-        Me.__n988af319139bfea146ca2abd.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(131852), CType(A.j.re(131856), System.Drawing.FontStyle), CType(A.j.re(131860), System.Drawing.GraphicsUnit), CByte(A.j.re(131864)))
+        Me.__n988af319139bfea146ca2abd.Font = HiddenFont(A.k.sj(214097), A.j.aaor(131852), CType(A.j.re(131856), System.Drawing.FontStyle), CType(A.j.re(131860), System.Drawing.GraphicsUnit), CByte(A.j.re(131864)))
         Me.__n988af319139bfea146ca2abd.Location = New System.Drawing.Point(A.j.re(131868), A.j.re(131872))
         Me.__n988af319139bfea146ca2abd.Name = A.k.sj(225906)
         Me.__n988af319139bfea146ca2abd.Size = New System.Drawing.Size(A.j.re(131876), A.j.re(131880))
@@ -285,7 +285,7 @@ Partial Class frm_FormGNL2
         Me.__n988af319139bfea146ca2abd.Text = A.k.sj(225587)
         '
         Me.__nd2b626dae0c97499d0cc2bdc.Checked = A.j.re(131888) <> 0
-        Me.__nd2b626dae0c97499d0cc2bdc.Format = CType(A.j.re(131892), System.Windows.Forms.DateTimePickerFormat)
+        Me.__nd2b626dae0c97499d0cc2bdc.Format = HiddenPickerFormat(A.j.re(131892))
         Me.__nd2b626dae0c97499d0cc2bdc.Location = New System.Drawing.Point(A.j.re(131896), A.j.re(131900))
         Me.__nd2b626dae0c97499d0cc2bdc.Name = A.k.sj(390152)
         Me.__nd2b626dae0c97499d0cc2bdc.ShowCheckBox = A.j.re(131904) <> 0
@@ -293,7 +293,7 @@ Partial Class frm_FormGNL2
         Me.__nd2b626dae0c97499d0cc2bdc.TabIndex = A.j.re(131916)
         '
         Me.__n76041893ded822cad95e7825.Checked = A.j.re(131920) <> 0
-        Me.__n76041893ded822cad95e7825.Format = CType(A.j.re(131924), System.Windows.Forms.DateTimePickerFormat)
+        Me.__n76041893ded822cad95e7825.Format = HiddenPickerFormat(A.j.re(131924))
         Me.__n76041893ded822cad95e7825.Location = New System.Drawing.Point(A.j.re(131928), A.j.re(131932))
         Me.__n76041893ded822cad95e7825.Name = A.k.sj(263941)
         Me.__n76041893ded822cad95e7825.ShowCheckBox = A.j.re(131936) <> 0
@@ -335,7 +335,7 @@ Partial Class frm_FormGNL2
         Me.__nd26b715881de3752c4e857a1.TabIndex = A.j.re(132032)
         '
         Me.__n5c6037e17112ad2502ced33a.AutoSize = A.j.re(132036) <> 0
-        Me.__n5c6037e17112ad2502ced33a.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132040), CType(A.j.re(132044), System.Drawing.FontStyle), CType(A.j.re(132048), System.Drawing.GraphicsUnit), CByte(A.j.re(132052)))
+        Me.__n5c6037e17112ad2502ced33a.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132040), CType(A.j.re(132044), System.Drawing.FontStyle), CType(A.j.re(132048), System.Drawing.GraphicsUnit), CByte(A.j.re(132052)))
         Me.__n5c6037e17112ad2502ced33a.Location = New System.Drawing.Point(A.j.re(132056), A.j.re(132060))
         Me.__n5c6037e17112ad2502ced33a.Name = A.k.sj(390224)
         Me.__n5c6037e17112ad2502ced33a.Size = New System.Drawing.Size(A.j.re(132064), A.j.re(132068))
@@ -344,7 +344,7 @@ Partial Class frm_FormGNL2
         Me.__n5c6037e17112ad2502ced33a.Text = A.k.sj(390310)
         '
         Me.__necabcf9456f655b8133caeb0.AutoSize = A.j.re(132076) <> 0
-        Me.__necabcf9456f655b8133caeb0.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132080), CType(A.j.re(132084), System.Drawing.FontStyle), CType(A.j.re(132088), System.Drawing.GraphicsUnit), CByte(A.j.re(132092)))
+        Me.__necabcf9456f655b8133caeb0.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132080), CType(A.j.re(132084), System.Drawing.FontStyle), CType(A.j.re(132088), System.Drawing.GraphicsUnit), CByte(A.j.re(132092)))
         Me.__necabcf9456f655b8133caeb0.Location = New System.Drawing.Point(A.j.re(132096), A.j.re(132100))
         Me.__necabcf9456f655b8133caeb0.Name = A.k.sj(225188)
         Me.__necabcf9456f655b8133caeb0.Size = New System.Drawing.Size(A.j.re(132104), A.j.re(132108))
@@ -352,7 +352,7 @@ Partial Class frm_FormGNL2
         Me.__necabcf9456f655b8133caeb0.Text = A.k.sj(225223)
         '
         Me.__na8b1b4fe0930de4baff9b552.AutoSize = A.j.re(132116) <> 0
-        Me.__na8b1b4fe0930de4baff9b552.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132120), CType(A.j.re(132124), System.Drawing.FontStyle), CType(A.j.re(132128), System.Drawing.GraphicsUnit), CByte(A.j.re(132132)))
+        Me.__na8b1b4fe0930de4baff9b552.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132120), CType(A.j.re(132124), System.Drawing.FontStyle), CType(A.j.re(132128), System.Drawing.GraphicsUnit), CByte(A.j.re(132132)))
         Me.__na8b1b4fe0930de4baff9b552.Location = New System.Drawing.Point(A.j.re(132136), A.j.re(132140))
         Me.__na8b1b4fe0930de4baff9b552.Name = A.k.sj(390367)
         Me.__na8b1b4fe0930de4baff9b552.Size = New System.Drawing.Size(A.j.re(132144), A.j.re(132148))
@@ -361,7 +361,7 @@ Partial Class frm_FormGNL2
         Me.__na8b1b4fe0930de4baff9b552.Text = A.k.sj(390453)
         '
         Me.__n75046585de3d1d05fdf793a3.AutoSize = A.j.re(132156) <> 0
-        Me.__n75046585de3d1d05fdf793a3.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132160), CType(A.j.re(132164), System.Drawing.FontStyle), CType(A.j.re(132168), System.Drawing.GraphicsUnit), CByte(A.j.re(132172)))
+        Me.__n75046585de3d1d05fdf793a3.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132160), CType(A.j.re(132164), System.Drawing.FontStyle), CType(A.j.re(132168), System.Drawing.GraphicsUnit), CByte(A.j.re(132172)))
         Me.__n75046585de3d1d05fdf793a3.Location = New System.Drawing.Point(A.j.re(132176), A.j.re(132180))
         Me.__n75046585de3d1d05fdf793a3.Name = A.k.sj(241536)
         Me.__n75046585de3d1d05fdf793a3.Size = New System.Drawing.Size(A.j.re(132184), A.j.re(132188))
@@ -369,7 +369,7 @@ Partial Class frm_FormGNL2
         Me.__n75046585de3d1d05fdf793a3.Text = A.k.sj(226183)
         '
         Me.__n57a811f1ed181bb2fd2786c1.AutoSize = A.j.re(132196) <> 0
-        Me.__n57a811f1ed181bb2fd2786c1.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132200), CType(A.j.re(132204), System.Drawing.FontStyle), CType(A.j.re(132208), System.Drawing.GraphicsUnit), CByte(A.j.re(132212)))
+        Me.__n57a811f1ed181bb2fd2786c1.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132200), CType(A.j.re(132204), System.Drawing.FontStyle), CType(A.j.re(132208), System.Drawing.GraphicsUnit), CByte(A.j.re(132212)))
         Me.__n57a811f1ed181bb2fd2786c1.Location = New System.Drawing.Point(A.j.re(132216), A.j.re(132220))
         Me.__n57a811f1ed181bb2fd2786c1.Name = A.k.sj(390550)
         Me.__n57a811f1ed181bb2fd2786c1.Size = New System.Drawing.Size(A.j.re(132224), A.j.re(132228))
@@ -378,7 +378,7 @@ Partial Class frm_FormGNL2
         Me.__n57a811f1ed181bb2fd2786c1.Text = A.k.sj(390608)
         '
         Me.__ndf5a59a3fc11519aaa5e9566.AutoSize = A.j.re(132236) <> 0
-        Me.__ndf5a59a3fc11519aaa5e9566.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132240), CType(A.j.re(132244), System.Drawing.FontStyle), CType(A.j.re(132248), System.Drawing.GraphicsUnit), CByte(A.j.re(132252)))
+        Me.__ndf5a59a3fc11519aaa5e9566.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132240), CType(A.j.re(132244), System.Drawing.FontStyle), CType(A.j.re(132248), System.Drawing.GraphicsUnit), CByte(A.j.re(132252)))
         Me.__ndf5a59a3fc11519aaa5e9566.Location = New System.Drawing.Point(A.j.re(132256), A.j.re(132260))
         Me.__ndf5a59a3fc11519aaa5e9566.Name = A.k.sj(225574)
         Me.__ndf5a59a3fc11519aaa5e9566.Size = New System.Drawing.Size(A.j.re(132264), A.j.re(132268))
@@ -386,7 +386,7 @@ Partial Class frm_FormGNL2
         Me.__ndf5a59a3fc11519aaa5e9566.Text = A.k.sj(225245)
         '
         Me.__n4e354948009000152409650b.AutoSize = A.j.re(132276) <> 0
-        Me.__n4e354948009000152409650b.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132280), CType(A.j.re(132284), System.Drawing.FontStyle), CType(A.j.re(132288), System.Drawing.GraphicsUnit), CByte(A.j.re(132292)))
+        Me.__n4e354948009000152409650b.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132280), CType(A.j.re(132284), System.Drawing.FontStyle), CType(A.j.re(132288), System.Drawing.GraphicsUnit), CByte(A.j.re(132292)))
         Me.__n4e354948009000152409650b.Location = New System.Drawing.Point(A.j.re(132296), A.j.re(132300))
         Me.__n4e354948009000152409650b.Name = A.k.sj(224138)
         Me.__n4e354948009000152409650b.Size = New System.Drawing.Size(A.j.re(132304), A.j.re(132308))
@@ -428,7 +428,7 @@ Partial Class frm_FormGNL2
         Me.__ndffc5883aeb580c84ea339b2.TabIndex = A.j.re(132396)
         '
         Me.__nbd4fc42a21f1f860a1030e6e.AutoSize = A.j.re(132400) <> 0
-        Me.__nbd4fc42a21f1f860a1030e6e.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132404), CType(A.j.re(132408), System.Drawing.FontStyle), CType(A.j.re(132412), System.Drawing.GraphicsUnit), CByte(A.j.re(132416)))
+        Me.__nbd4fc42a21f1f860a1030e6e.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132404), CType(A.j.re(132408), System.Drawing.FontStyle), CType(A.j.re(132412), System.Drawing.GraphicsUnit), CByte(A.j.re(132416)))
         Me.__nbd4fc42a21f1f860a1030e6e.Location = New System.Drawing.Point(A.j.re(132420), A.j.re(132424))
         Me.__nbd4fc42a21f1f860a1030e6e.Name = A.k.sj(237688)
         Me.__nbd4fc42a21f1f860a1030e6e.Size = New System.Drawing.Size(A.j.re(132428), A.j.re(132432))
@@ -437,7 +437,7 @@ Partial Class frm_FormGNL2
         Me.__nbd4fc42a21f1f860a1030e6e.Text = A.k.sj(390687)
         '
         Me.__n1f18d650d205d71d934c3646.AutoSize = A.j.re(132440) <> 0
-        Me.__n1f18d650d205d71d934c3646.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132444), CType(A.j.re(132448), System.Drawing.FontStyle), CType(A.j.re(132452), System.Drawing.GraphicsUnit), CByte(A.j.re(132456)))
+        Me.__n1f18d650d205d71d934c3646.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132444), CType(A.j.re(132448), System.Drawing.FontStyle), CType(A.j.re(132452), System.Drawing.GraphicsUnit), CByte(A.j.re(132456)))
         Me.__n1f18d650d205d71d934c3646.Location = New System.Drawing.Point(A.j.re(132460), A.j.re(132464))
         Me.__n1f18d650d205d71d934c3646.Name = A.k.sj(225283)
         Me.__n1f18d650d205d71d934c3646.Size = New System.Drawing.Size(A.j.re(132468), A.j.re(132472))
@@ -445,7 +445,7 @@ Partial Class frm_FormGNL2
         Me.__n1f18d650d205d71d934c3646.Text = A.k.sj(225296)
         '
         Me.__n77adfc95029e73b173f60e55.AutoSize = A.j.re(132480) <> 0
-        Me.__n77adfc95029e73b173f60e55.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132484), CType(A.j.re(132488), System.Drawing.FontStyle), CType(A.j.re(132492), System.Drawing.GraphicsUnit), CByte(A.j.re(132496)))
+        Me.__n77adfc95029e73b173f60e55.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132484), CType(A.j.re(132488), System.Drawing.FontStyle), CType(A.j.re(132492), System.Drawing.GraphicsUnit), CByte(A.j.re(132496)))
         Me.__n77adfc95029e73b173f60e55.ForeColor = System.Drawing.Color.Red
         Me.__n77adfc95029e73b173f60e55.Location = New System.Drawing.Point(A.j.re(132500), A.j.re(132504))
         Me.__n77adfc95029e73b173f60e55.Name = A.k.sj(235767)
@@ -477,7 +477,7 @@ Partial Class frm_FormGNL2
         Me.__nef6cbd2161eaea7943ce8693.TabStop = A.j.re(132540) <> 0
         '
         Me.__n9652595f37edd08c51dfa265.AutoSize = A.j.re(132544) <> 0
-        Me.__n9652595f37edd08c51dfa265.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132548), CType(A.j.re(132552), System.Drawing.FontStyle), CType(A.j.re(132556), System.Drawing.GraphicsUnit), CByte(A.j.re(132560)))
+        Me.__n9652595f37edd08c51dfa265.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132548), CType(A.j.re(132552), System.Drawing.FontStyle), CType(A.j.re(132556), System.Drawing.GraphicsUnit), CByte(A.j.re(132560)))
         Me.__n9652595f37edd08c51dfa265.Location = New System.Drawing.Point(A.j.re(132564), A.j.re(132568))
         Me.__n9652595f37edd08c51dfa265.Name = A.k.sj(390779)
         Me.__n9652595f37edd08c51dfa265.Size = New System.Drawing.Size(A.j.re(132572), A.j.re(132576))
@@ -487,7 +487,7 @@ Partial Class frm_FormGNL2
         Me.__n9652595f37edd08c51dfa265.UseVisualStyleBackColor = A.j.re(132584) <> 0
         '
         Me.__nffe679bb831c95b67dc17819.AutoSize = A.j.re(132588) <> 0
-        Me.__nffe679bb831c95b67dc17819.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132592), CType(A.j.re(132596), System.Drawing.FontStyle), CType(A.j.re(132600), System.Drawing.GraphicsUnit), CByte(A.j.re(132604)))
+        Me.__nffe679bb831c95b67dc17819.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132592), CType(A.j.re(132596), System.Drawing.FontStyle), CType(A.j.re(132600), System.Drawing.GraphicsUnit), CByte(A.j.re(132604)))
         Me.__nffe679bb831c95b67dc17819.Location = New System.Drawing.Point(A.j.re(132608), A.j.re(132612))
         Me.__nffe679bb831c95b67dc17819.Name = A.k.sj(390893)
         Me.__nffe679bb831c95b67dc17819.Size = New System.Drawing.Size(A.j.re(132616), A.j.re(132620))
@@ -497,7 +497,7 @@ Partial Class frm_FormGNL2
         Me.__nffe679bb831c95b67dc17819.UseVisualStyleBackColor = A.j.re(132628) <> 0
         '
         Me.__n36a9e7f1c95b82ffb99743e0.AutoSize = A.j.re(132632) <> 0
-        Me.__n36a9e7f1c95b82ffb99743e0.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132636), CType(A.j.re(132640), System.Drawing.FontStyle), CType(A.j.re(132644), System.Drawing.GraphicsUnit), CByte(A.j.re(132648)))
+        Me.__n36a9e7f1c95b82ffb99743e0.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132636), CType(A.j.re(132640), System.Drawing.FontStyle), CType(A.j.re(132644), System.Drawing.GraphicsUnit), CByte(A.j.re(132648)))
         Me.__n36a9e7f1c95b82ffb99743e0.Location = New System.Drawing.Point(A.j.re(132652), A.j.re(132656))
         Me.__n36a9e7f1c95b82ffb99743e0.Name = A.k.sj(391007)
         Me.__n36a9e7f1c95b82ffb99743e0.Size = New System.Drawing.Size(A.j.re(132660), A.j.re(132664))
@@ -507,7 +507,7 @@ Partial Class frm_FormGNL2
         Me.__n36a9e7f1c95b82ffb99743e0.UseVisualStyleBackColor = A.j.re(132672) <> 0
         '
         Me.__na12871fee210fb8619291eae.AutoSize = A.j.re(132676) <> 0
-        Me.__na12871fee210fb8619291eae.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132680), CType(A.j.re(132684), System.Drawing.FontStyle), CType(A.j.re(132688), System.Drawing.GraphicsUnit), CByte(A.j.re(132692)))
+        Me.__na12871fee210fb8619291eae.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132680), CType(A.j.re(132684), System.Drawing.FontStyle), CType(A.j.re(132688), System.Drawing.GraphicsUnit), CByte(A.j.re(132692)))
         Me.__na12871fee210fb8619291eae.Location = New System.Drawing.Point(A.j.re(132696), A.j.re(132700))
         Me.__na12871fee210fb8619291eae.Name = A.k.sj(391121)
         Me.__na12871fee210fb8619291eae.Size = New System.Drawing.Size(A.j.re(132704), A.j.re(132708))
@@ -517,7 +517,7 @@ Partial Class frm_FormGNL2
         Me.__na12871fee210fb8619291eae.UseVisualStyleBackColor = A.j.re(132716) <> 0
         '
         Me.__n50cff72c8e550546d661ec23.AutoSize = A.j.re(132720) <> 0
-        Me.__n50cff72c8e550546d661ec23.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132724), CType(A.j.re(132728), System.Drawing.FontStyle), CType(A.j.re(132732), System.Drawing.GraphicsUnit), CByte(A.j.re(132736)))
+        Me.__n50cff72c8e550546d661ec23.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132724), CType(A.j.re(132728), System.Drawing.FontStyle), CType(A.j.re(132732), System.Drawing.GraphicsUnit), CByte(A.j.re(132736)))
         Me.__n50cff72c8e550546d661ec23.Location = New System.Drawing.Point(A.j.re(132740), A.j.re(132744))
         Me.__n50cff72c8e550546d661ec23.Name = A.k.sj(391235)
         Me.__n50cff72c8e550546d661ec23.Size = New System.Drawing.Size(A.j.re(132748), A.j.re(132752))
@@ -527,7 +527,7 @@ Partial Class frm_FormGNL2
         Me.__n50cff72c8e550546d661ec23.UseVisualStyleBackColor = A.j.re(132760) <> 0
         '
         Me.__nd4ea3fc5537ce615543ea44f.AutoSize = A.j.re(132764) <> 0
-        Me.__nd4ea3fc5537ce615543ea44f.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132768), CType(A.j.re(132772), System.Drawing.FontStyle), CType(A.j.re(132776), System.Drawing.GraphicsUnit), CByte(A.j.re(132780)))
+        Me.__nd4ea3fc5537ce615543ea44f.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132768), CType(A.j.re(132772), System.Drawing.FontStyle), CType(A.j.re(132776), System.Drawing.GraphicsUnit), CByte(A.j.re(132780)))
         Me.__nd4ea3fc5537ce615543ea44f.Location = New System.Drawing.Point(A.j.re(132784), A.j.re(132788))
         Me.__nd4ea3fc5537ce615543ea44f.Name = A.k.sj(391349)
         Me.__nd4ea3fc5537ce615543ea44f.Size = New System.Drawing.Size(A.j.re(132792), A.j.re(132796))
@@ -537,7 +537,7 @@ Partial Class frm_FormGNL2
         Me.__nd4ea3fc5537ce615543ea44f.UseVisualStyleBackColor = A.j.re(132804) <> 0
         '
         Me.__nb7586d310e5efb1b7d10a917.AutoSize = A.j.re(132808) <> 0
-        Me.__nb7586d310e5efb1b7d10a917.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132812), CType(A.j.re(132816), System.Drawing.FontStyle), CType(A.j.re(132820), System.Drawing.GraphicsUnit), CByte(A.j.re(132824)))
+        Me.__nb7586d310e5efb1b7d10a917.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132812), CType(A.j.re(132816), System.Drawing.FontStyle), CType(A.j.re(132820), System.Drawing.GraphicsUnit), CByte(A.j.re(132824)))
         Me.__nb7586d310e5efb1b7d10a917.Location = New System.Drawing.Point(A.j.re(132828), A.j.re(132832))
         Me.__nb7586d310e5efb1b7d10a917.Name = A.k.sj(391463)
         Me.__nb7586d310e5efb1b7d10a917.Size = New System.Drawing.Size(A.j.re(132836), A.j.re(132840))
@@ -547,7 +547,7 @@ Partial Class frm_FormGNL2
         Me.__nb7586d310e5efb1b7d10a917.UseVisualStyleBackColor = A.j.re(132848) <> 0
         '
         Me.__n7c2f2290b282a9630f38a244.AutoSize = A.j.re(132852) <> 0
-        Me.__n7c2f2290b282a9630f38a244.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132856), CType(A.j.re(132860), System.Drawing.FontStyle), CType(A.j.re(132864), System.Drawing.GraphicsUnit), CByte(A.j.re(132868)))
+        Me.__n7c2f2290b282a9630f38a244.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132856), CType(A.j.re(132860), System.Drawing.FontStyle), CType(A.j.re(132864), System.Drawing.GraphicsUnit), CByte(A.j.re(132868)))
         Me.__n7c2f2290b282a9630f38a244.Location = New System.Drawing.Point(A.j.re(132872), A.j.re(132876))
         Me.__n7c2f2290b282a9630f38a244.Name = A.k.sj(391484)
         Me.__n7c2f2290b282a9630f38a244.Size = New System.Drawing.Size(A.j.re(132880), A.j.re(132884))
@@ -557,7 +557,7 @@ Partial Class frm_FormGNL2
         Me.__n7c2f2290b282a9630f38a244.UseVisualStyleBackColor = A.j.re(132892) <> 0
         '
         Me.__nf94d7226f46fe9ddfec9f135.AutoSize = A.j.re(132896) <> 0
-        Me.__nf94d7226f46fe9ddfec9f135.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132900), CType(A.j.re(132904), System.Drawing.FontStyle), CType(A.j.re(132908), System.Drawing.GraphicsUnit), CByte(A.j.re(132912)))
+        Me.__nf94d7226f46fe9ddfec9f135.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132900), CType(A.j.re(132904), System.Drawing.FontStyle), CType(A.j.re(132908), System.Drawing.GraphicsUnit), CByte(A.j.re(132912)))
         Me.__nf94d7226f46fe9ddfec9f135.Location = New System.Drawing.Point(A.j.re(132916), A.j.re(132920))
         Me.__nf94d7226f46fe9ddfec9f135.Name = A.k.sj(391598)
         Me.__nf94d7226f46fe9ddfec9f135.Size = New System.Drawing.Size(A.j.re(132924), A.j.re(132928))
@@ -568,7 +568,7 @@ Partial Class frm_FormGNL2
         '
         Me.__n70e34c863b2cd26829ca7eaf.AutoSize = A.j.re(132940) <> 0
         Me.__n70e34c863b2cd26829ca7eaf.Enabled = A.j.re(132944) <> 0
-        Me.__n70e34c863b2cd26829ca7eaf.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132948), CType(A.j.re(132952), System.Drawing.FontStyle), CType(A.j.re(132956), System.Drawing.GraphicsUnit), CByte(A.j.re(132960)))
+        Me.__n70e34c863b2cd26829ca7eaf.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132948), CType(A.j.re(132952), System.Drawing.FontStyle), CType(A.j.re(132956), System.Drawing.GraphicsUnit), CByte(A.j.re(132960)))
         Me.__n70e34c863b2cd26829ca7eaf.Location = New System.Drawing.Point(A.j.re(132964), A.j.re(132968))
         Me.__n70e34c863b2cd26829ca7eaf.Name = A.k.sj(391712)
         Me.__n70e34c863b2cd26829ca7eaf.Size = New System.Drawing.Size(A.j.re(132972), A.j.re(132976))
@@ -578,7 +578,7 @@ Partial Class frm_FormGNL2
         Me.__n70e34c863b2cd26829ca7eaf.UseVisualStyleBackColor = A.j.re(132984) <> 0
         '
         Me.__n7a53cc5deb60512f3dacacc7.AutoSize = A.j.re(132988) <> 0
-        Me.__n7a53cc5deb60512f3dacacc7.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(132992), CType(A.j.re(132996), System.Drawing.FontStyle), CType(A.j.re(133000), System.Drawing.GraphicsUnit), CByte(A.j.re(133004)))
+        Me.__n7a53cc5deb60512f3dacacc7.Font = HiddenFont(A.k.sj(214097), A.j.aaor(132992), CType(A.j.re(132996), System.Drawing.FontStyle), CType(A.j.re(133000), System.Drawing.GraphicsUnit), CByte(A.j.re(133004)))
         Me.__n7a53cc5deb60512f3dacacc7.Location = New System.Drawing.Point(A.j.re(133008), A.j.re(133012))
         Me.__n7a53cc5deb60512f3dacacc7.Name = A.k.sj(391802)
         Me.__n7a53cc5deb60512f3dacacc7.Size = New System.Drawing.Size(A.j.re(133016), A.j.re(133020))
@@ -589,7 +589,7 @@ Partial Class frm_FormGNL2
         '
         Me.__nf9535535516e208e35e9c0e7.AutoSize = A.j.re(133032) <> 0
         Me.__nf9535535516e208e35e9c0e7.Enabled = A.j.re(133036) <> 0
-        Me.__nf9535535516e208e35e9c0e7.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133040), CType(A.j.re(133044), System.Drawing.FontStyle), CType(A.j.re(133048), System.Drawing.GraphicsUnit), CByte(A.j.re(133052)))
+        Me.__nf9535535516e208e35e9c0e7.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133040), CType(A.j.re(133044), System.Drawing.FontStyle), CType(A.j.re(133048), System.Drawing.GraphicsUnit), CByte(A.j.re(133052)))
         Me.__nf9535535516e208e35e9c0e7.Location = New System.Drawing.Point(A.j.re(133056), A.j.re(133060))
         Me.__nf9535535516e208e35e9c0e7.Name = A.k.sj(391964)
         Me.__nf9535535516e208e35e9c0e7.Size = New System.Drawing.Size(A.j.re(133064), A.j.re(133068))
@@ -599,7 +599,7 @@ Partial Class frm_FormGNL2
         Me.__nf9535535516e208e35e9c0e7.UseVisualStyleBackColor = A.j.re(133076) <> 0
         '
         Me.__n9d1e0e2d9459d06523ad13e2.AutoSize = A.j.re(133080) <> 0
-        Me.__n9d1e0e2d9459d06523ad13e2.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133084), CType(A.j.re(133088), System.Drawing.FontStyle), CType(A.j.re(133092), System.Drawing.GraphicsUnit), CByte(A.j.re(133096)))
+        Me.__n9d1e0e2d9459d06523ad13e2.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133084), CType(A.j.re(133088), System.Drawing.FontStyle), CType(A.j.re(133092), System.Drawing.GraphicsUnit), CByte(A.j.re(133096)))
         Me.__n9d1e0e2d9459d06523ad13e2.Location = New System.Drawing.Point(A.j.re(133100), A.j.re(133104))
         Me.__n9d1e0e2d9459d06523ad13e2.Name = A.k.sj(392005)
         Me.__n9d1e0e2d9459d06523ad13e2.Size = New System.Drawing.Size(A.j.re(133108), A.j.re(133112))
@@ -609,7 +609,7 @@ Partial Class frm_FormGNL2
         Me.__n9d1e0e2d9459d06523ad13e2.UseVisualStyleBackColor = A.j.re(133120) <> 0
         '
         Me.__n4d7b3ef7300acf70c892d832.AutoSize = A.j.re(133124) <> 0
-        Me.__n4d7b3ef7300acf70c892d832.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133128), CType(A.j.re(133132), System.Drawing.FontStyle), CType(A.j.re(133136), System.Drawing.GraphicsUnit), CByte(A.j.re(133140)))
+        Me.__n4d7b3ef7300acf70c892d832.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133128), CType(A.j.re(133132), System.Drawing.FontStyle), CType(A.j.re(133136), System.Drawing.GraphicsUnit), CByte(A.j.re(133140)))
         Me.__n4d7b3ef7300acf70c892d832.Location = New System.Drawing.Point(A.j.re(133144), A.j.re(133148))
         Me.__n4d7b3ef7300acf70c892d832.Name = A.k.sj(392091)
         Me.__n4d7b3ef7300acf70c892d832.Size = New System.Drawing.Size(A.j.re(133152), A.j.re(133156))
@@ -619,7 +619,7 @@ Partial Class frm_FormGNL2
         Me.__n4d7b3ef7300acf70c892d832.UseVisualStyleBackColor = A.j.re(133164) <> 0
         '
         Me.__ndc0e9c3658a1a3ed1ec94274.AutoSize = A.j.re(133168) <> 0
-        Me.__ndc0e9c3658a1a3ed1ec94274.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133172), CType(A.j.re(133176), System.Drawing.FontStyle), CType(A.j.re(133180), System.Drawing.GraphicsUnit), CByte(A.j.re(133184)))
+        Me.__ndc0e9c3658a1a3ed1ec94274.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133172), CType(A.j.re(133176), System.Drawing.FontStyle), CType(A.j.re(133180), System.Drawing.GraphicsUnit), CByte(A.j.re(133184)))
         Me.__ndc0e9c3658a1a3ed1ec94274.Location = New System.Drawing.Point(A.j.re(133188), A.j.re(133192))
         Me.__ndc0e9c3658a1a3ed1ec94274.Name = A.k.sj(392257)
         Me.__ndc0e9c3658a1a3ed1ec94274.Size = New System.Drawing.Size(A.j.re(133196), A.j.re(133200))
@@ -630,7 +630,7 @@ Partial Class frm_FormGNL2
         '
         Me.__nc555eab45d08845ae9f10d45.AutoSize = A.j.re(133212) <> 0
         Me.__nc555eab45d08845ae9f10d45.Checked = A.j.re(133216) <> 0
-        Me.__nc555eab45d08845ae9f10d45.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133220), CType(A.j.re(133224), System.Drawing.FontStyle), CType(A.j.re(133228), System.Drawing.GraphicsUnit), CByte(A.j.re(133232)))
+        Me.__nc555eab45d08845ae9f10d45.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133220), CType(A.j.re(133224), System.Drawing.FontStyle), CType(A.j.re(133228), System.Drawing.GraphicsUnit), CByte(A.j.re(133232)))
         Me.__nc555eab45d08845ae9f10d45.Location = New System.Drawing.Point(A.j.re(133236), A.j.re(133240))
         Me.__nc555eab45d08845ae9f10d45.Name = A.k.sj(392353)
         Me.__nc555eab45d08845ae9f10d45.Size = New System.Drawing.Size(A.j.re(133244), A.j.re(133248))
@@ -641,7 +641,7 @@ Partial Class frm_FormGNL2
         Me.__nc555eab45d08845ae9f10d45.UseVisualStyleBackColor = A.j.re(133260) <> 0
         '
         Me.__n4a64a107f0cb32536e5bce6c.AutoSize = A.j.re(133264) <> 0
-        Me.__n4a64a107f0cb32536e5bce6c.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133268), CType(A.j.re(133272), System.Drawing.FontStyle), CType(A.j.re(133276), System.Drawing.GraphicsUnit), CByte(A.j.re(133280)))
+        Me.__n4a64a107f0cb32536e5bce6c.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133268), CType(A.j.re(133272), System.Drawing.FontStyle), CType(A.j.re(133276), System.Drawing.GraphicsUnit), CByte(A.j.re(133280)))
         Me.__n4a64a107f0cb32536e5bce6c.Location = New System.Drawing.Point(A.j.re(133284), A.j.re(133288))
         Me.__n4a64a107f0cb32536e5bce6c.Name = A.k.sj(392403)
         Me.__n4a64a107f0cb32536e5bce6c.Size = New System.Drawing.Size(A.j.re(133292), A.j.re(133296))
@@ -651,7 +651,7 @@ Partial Class frm_FormGNL2
         Me.__n4a64a107f0cb32536e5bce6c.UseVisualStyleBackColor = A.j.re(133304) <> 0
         '
         Me.__nf299791cddd3d6664f667084.AutoSize = A.j.re(133308) <> 0
-        Me.__nf299791cddd3d6664f667084.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133312), CType(A.j.re(133316), System.Drawing.FontStyle), CType(A.j.re(133320), System.Drawing.GraphicsUnit), CByte(A.j.re(133324)))
+        Me.__nf299791cddd3d6664f667084.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133312), CType(A.j.re(133316), System.Drawing.FontStyle), CType(A.j.re(133320), System.Drawing.GraphicsUnit), CByte(A.j.re(133324)))
         Me.__nf299791cddd3d6664f667084.Location = New System.Drawing.Point(A.j.re(133328), A.j.re(133332))
         Me.__nf299791cddd3d6664f667084.Name = A.k.sj(392473)
         Me.__nf299791cddd3d6664f667084.Size = New System.Drawing.Size(A.j.re(133336), A.j.re(133340))
@@ -660,7 +660,7 @@ Partial Class frm_FormGNL2
         Me.__nf299791cddd3d6664f667084.Text = A.k.sj(392543)
         '
         Me.__nab897fbdedfa502b2d839b6a.AutoSize = A.j.re(133348) <> 0
-        Me.__nab897fbdedfa502b2d839b6a.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133352), CType(A.j.re(133356), System.Drawing.FontStyle), CType(A.j.re(133360), System.Drawing.GraphicsUnit), CByte(A.j.re(133364)))
+        Me.__nab897fbdedfa502b2d839b6a.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133352), CType(A.j.re(133356), System.Drawing.FontStyle), CType(A.j.re(133360), System.Drawing.GraphicsUnit), CByte(A.j.re(133364)))
         Me.__nab897fbdedfa502b2d839b6a.Location = New System.Drawing.Point(A.j.re(133368), A.j.re(133372))
         Me.__nab897fbdedfa502b2d839b6a.Name = A.k.sj(289245)
         Me.__nab897fbdedfa502b2d839b6a.Size = New System.Drawing.Size(A.j.re(133376), A.j.re(133380))
@@ -738,7 +738,7 @@ Partial Class frm_FormGNL2
         Me.__ne707bb0255363ce4af4d59c8.Text = A.k.sj(392651)
         '
         Me.__nf5ced90fd1be73a76a863237.AutoSize = A.j.re(133464) <> 0
-        Me.__nf5ced90fd1be73a76a863237.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133468), CType(A.j.re(133472), System.Drawing.FontStyle), CType(A.j.re(133476), System.Drawing.GraphicsUnit), CByte(A.j.re(133480)))
+        Me.__nf5ced90fd1be73a76a863237.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133468), CType(A.j.re(133472), System.Drawing.FontStyle), CType(A.j.re(133476), System.Drawing.GraphicsUnit), CByte(A.j.re(133480)))
         Me.__nf5ced90fd1be73a76a863237.ForeColor = System.Drawing.Color.Red
         Me.__nf5ced90fd1be73a76a863237.Location = New System.Drawing.Point(A.j.re(133484), A.j.re(133488))
         Me.__nf5ced90fd1be73a76a863237.Name = A.k.sj(223494)
@@ -747,7 +747,7 @@ Partial Class frm_FormGNL2
         Me.__nf5ced90fd1be73a76a863237.Text = A.k.sj(222796)
         '
         Me.__nc8375c97ff4de7ffd388c9d4.AutoSize = A.j.re(133504) <> 0
-        Me.__nc8375c97ff4de7ffd388c9d4.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133508), CType(A.j.re(133512), System.Drawing.FontStyle), CType(A.j.re(133516), System.Drawing.GraphicsUnit), CByte(A.j.re(133520)))
+        Me.__nc8375c97ff4de7ffd388c9d4.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133508), CType(A.j.re(133512), System.Drawing.FontStyle), CType(A.j.re(133516), System.Drawing.GraphicsUnit), CByte(A.j.re(133520)))
         Me.__nc8375c97ff4de7ffd388c9d4.ForeColor = System.Drawing.Color.Red
         Me.__nc8375c97ff4de7ffd388c9d4.Location = New System.Drawing.Point(A.j.re(133524), A.j.re(133528))
         Me.__nc8375c97ff4de7ffd388c9d4.Name = A.k.sj(233658)
@@ -756,7 +756,7 @@ Partial Class frm_FormGNL2
         Me.__nc8375c97ff4de7ffd388c9d4.Text = A.k.sj(222796)
         '
         Me.__n3ff9292ba5f21031dff50cc2.AutoSize = A.j.re(133544) <> 0
-        Me.__n3ff9292ba5f21031dff50cc2.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133548), CType(A.j.re(133552), System.Drawing.FontStyle), CType(A.j.re(133556), System.Drawing.GraphicsUnit), CByte(A.j.re(133560)))
+        Me.__n3ff9292ba5f21031dff50cc2.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133548), CType(A.j.re(133552), System.Drawing.FontStyle), CType(A.j.re(133556), System.Drawing.GraphicsUnit), CByte(A.j.re(133560)))
         Me.__n3ff9292ba5f21031dff50cc2.ForeColor = System.Drawing.Color.Red
         Me.__n3ff9292ba5f21031dff50cc2.Location = New System.Drawing.Point(A.j.re(133564), A.j.re(133568))
         Me.__n3ff9292ba5f21031dff50cc2.Name = A.k.sj(233643)
@@ -765,7 +765,7 @@ Partial Class frm_FormGNL2
         Me.__n3ff9292ba5f21031dff50cc2.Text = A.k.sj(222796)
         '
         Me.__nbd3dd7a61e34584edd374ac1.AutoSize = A.j.re(133584) <> 0
-        Me.__nbd3dd7a61e34584edd374ac1.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133588), CType(A.j.re(133592), System.Drawing.FontStyle), CType(A.j.re(133596), System.Drawing.GraphicsUnit), CByte(A.j.re(133600)))
+        Me.__nbd3dd7a61e34584edd374ac1.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133588), CType(A.j.re(133592), System.Drawing.FontStyle), CType(A.j.re(133596), System.Drawing.GraphicsUnit), CByte(A.j.re(133600)))
         Me.__nbd3dd7a61e34584edd374ac1.ForeColor = System.Drawing.Color.Red
         Me.__nbd3dd7a61e34584edd374ac1.Location = New System.Drawing.Point(A.j.re(133604), A.j.re(133608))
         Me.__nbd3dd7a61e34584edd374ac1.Name = A.k.sj(233628)
@@ -774,7 +774,7 @@ Partial Class frm_FormGNL2
         Me.__nbd3dd7a61e34584edd374ac1.Text = A.k.sj(222796)
         '
         Me.__n332078622e9d44ebffd2e1df.AutoSize = A.j.re(133624) <> 0
-        Me.__n332078622e9d44ebffd2e1df.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133628), CType(A.j.re(133632), System.Drawing.FontStyle), CType(A.j.re(133636), System.Drawing.GraphicsUnit), CByte(A.j.re(133640)))
+        Me.__n332078622e9d44ebffd2e1df.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133628), CType(A.j.re(133632), System.Drawing.FontStyle), CType(A.j.re(133636), System.Drawing.GraphicsUnit), CByte(A.j.re(133640)))
         Me.__n332078622e9d44ebffd2e1df.ForeColor = System.Drawing.Color.Red
         Me.__n332078622e9d44ebffd2e1df.Location = New System.Drawing.Point(A.j.re(133644), A.j.re(133648))
         Me.__n332078622e9d44ebffd2e1df.Name = A.k.sj(227180)
@@ -783,7 +783,7 @@ Partial Class frm_FormGNL2
         Me.__n332078622e9d44ebffd2e1df.Text = A.k.sj(222796)
         '
         Me.__n5ef358b2b0d9ec7733f53e68.AutoSize = A.j.re(133664) <> 0
-        Me.__n5ef358b2b0d9ec7733f53e68.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133668), CType(A.j.re(133672), System.Drawing.FontStyle), CType(A.j.re(133676), System.Drawing.GraphicsUnit), CByte(A.j.re(133680)))
+        Me.__n5ef358b2b0d9ec7733f53e68.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133668), CType(A.j.re(133672), System.Drawing.FontStyle), CType(A.j.re(133676), System.Drawing.GraphicsUnit), CByte(A.j.re(133680)))
         Me.__n5ef358b2b0d9ec7733f53e68.ForeColor = System.Drawing.Color.Red
         Me.__n5ef358b2b0d9ec7733f53e68.Location = New System.Drawing.Point(A.j.re(133684), A.j.re(133688))
         Me.__n5ef358b2b0d9ec7733f53e68.Name = A.k.sj(230420)
@@ -792,7 +792,7 @@ Partial Class frm_FormGNL2
         Me.__n5ef358b2b0d9ec7733f53e68.Text = A.k.sj(222796)
         '
         Me.__n14016934aaeb3931346dc771.AutoSize = A.j.re(133704) <> 0
-        Me.__n14016934aaeb3931346dc771.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133708), CType(A.j.re(133712), System.Drawing.FontStyle), CType(A.j.re(133716), System.Drawing.GraphicsUnit), CByte(A.j.re(133720)))
+        Me.__n14016934aaeb3931346dc771.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133708), CType(A.j.re(133712), System.Drawing.FontStyle), CType(A.j.re(133716), System.Drawing.GraphicsUnit), CByte(A.j.re(133720)))
         Me.__n14016934aaeb3931346dc771.ForeColor = System.Drawing.Color.Red
         Me.__n14016934aaeb3931346dc771.Location = New System.Drawing.Point(A.j.re(133724), A.j.re(133728))
         Me.__n14016934aaeb3931346dc771.Name = A.k.sj(297644)
@@ -826,7 +826,7 @@ Partial Class frm_FormGNL2
         Me.__n690ba5b8a42559f61d848e99.TabIndex = A.j.re(133800)
         '
         Me.__n3d73c0c831c942c1996ca667.AutoSize = A.j.re(133804) <> 0
-        Me.__n3d73c0c831c942c1996ca667.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133808), CType(A.j.re(133812), System.Drawing.FontStyle), CType(A.j.re(133816), System.Drawing.GraphicsUnit), CByte(A.j.re(133820)))
+        Me.__n3d73c0c831c942c1996ca667.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133808), CType(A.j.re(133812), System.Drawing.FontStyle), CType(A.j.re(133816), System.Drawing.GraphicsUnit), CByte(A.j.re(133820)))
         Me.__n3d73c0c831c942c1996ca667.Location = New System.Drawing.Point(A.j.re(133824), A.j.re(133828))
         Me.__n3d73c0c831c942c1996ca667.Name = A.k.sj(392749)
         Me.__n3d73c0c831c942c1996ca667.Size = New System.Drawing.Size(A.j.re(133832), A.j.re(133836))
@@ -835,7 +835,7 @@ Partial Class frm_FormGNL2
         Me.__n3d73c0c831c942c1996ca667.Text = A.k.sj(242287)
         '
         Me.__n19d2caac5b173e21e7f0e6a7.Checked = A.j.re(133844) <> 0
-        Me.__n19d2caac5b173e21e7f0e6a7.Format = CType(A.j.re(133848), System.Windows.Forms.DateTimePickerFormat)
+        Me.__n19d2caac5b173e21e7f0e6a7.Format = HiddenPickerFormat(A.j.re(133848))
         Me.__n19d2caac5b173e21e7f0e6a7.Location = New System.Drawing.Point(A.j.re(133852), A.j.re(133856))
         Me.__n19d2caac5b173e21e7f0e6a7.Name = A.k.sj(392827)
         Me.__n19d2caac5b173e21e7f0e6a7.ShowCheckBox = A.j.re(133860) <> 0
@@ -843,7 +843,7 @@ Partial Class frm_FormGNL2
         Me.__n19d2caac5b173e21e7f0e6a7.TabIndex = A.j.re(133872)
         '
         Me.__n907fc8ee5625eb4ce539e155.AutoSize = A.j.re(133876) <> 0
-        Me.__n907fc8ee5625eb4ce539e155.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(133880), CType(A.j.re(133884), System.Drawing.FontStyle), CType(A.j.re(133888), System.Drawing.GraphicsUnit), CByte(A.j.re(133892)))
+        Me.__n907fc8ee5625eb4ce539e155.Font = HiddenFont(A.k.sj(214097), A.j.aaor(133880), CType(A.j.re(133884), System.Drawing.FontStyle), CType(A.j.re(133888), System.Drawing.GraphicsUnit), CByte(A.j.re(133892)))
         Me.__n907fc8ee5625eb4ce539e155.Location = New System.Drawing.Point(A.j.re(133896), A.j.re(133900))
         Me.__n907fc8ee5625eb4ce539e155.Name = A.k.sj(392856)
         Me.__n907fc8ee5625eb4ce539e155.Size = New System.Drawing.Size(A.j.re(133904), A.j.re(133908))
@@ -885,7 +885,7 @@ Partial Class frm_FormGNL2
         Me.__n873003201bf934ec46e1bb3e.TabIndex = A.j.re(133992)
         '
         Me.__nf25a3ecbac0116fdbb747757.AutoSize = A.j.re(133996) <> 0
-        Me.__nf25a3ecbac0116fdbb747757.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134000), CType(A.j.re(134004), System.Drawing.FontStyle), CType(A.j.re(134008), System.Drawing.GraphicsUnit), CByte(A.j.re(134012)))
+        Me.__nf25a3ecbac0116fdbb747757.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134000), CType(A.j.re(134004), System.Drawing.FontStyle), CType(A.j.re(134008), System.Drawing.GraphicsUnit), CByte(A.j.re(134012)))
         Me.__nf25a3ecbac0116fdbb747757.Location = New System.Drawing.Point(A.j.re(134016), A.j.re(134020))
         Me.__nf25a3ecbac0116fdbb747757.Name = A.k.sj(392937)
         Me.__nf25a3ecbac0116fdbb747757.Size = New System.Drawing.Size(A.j.re(134024), A.j.re(134028))
@@ -894,7 +894,7 @@ Partial Class frm_FormGNL2
         Me.__nf25a3ecbac0116fdbb747757.Text = A.k.sj(242469)
         '
         Me.__nae592fea7a46588094901044.Checked = A.j.re(134036) <> 0
-        Me.__nae592fea7a46588094901044.Format = CType(A.j.re(134040), System.Windows.Forms.DateTimePickerFormat)
+        Me.__nae592fea7a46588094901044.Format = HiddenPickerFormat(A.j.re(134040))
         Me.__nae592fea7a46588094901044.Location = New System.Drawing.Point(A.j.re(134044), A.j.re(134048))
         Me.__nae592fea7a46588094901044.Name = A.k.sj(304777)
         Me.__nae592fea7a46588094901044.ShowCheckBox = A.j.re(134052) <> 0
@@ -902,7 +902,7 @@ Partial Class frm_FormGNL2
         Me.__nae592fea7a46588094901044.TabIndex = A.j.re(134064)
         '
         Me.__n0cbe2530826620a35c083d1e.AutoSize = A.j.re(134068) <> 0
-        Me.__n0cbe2530826620a35c083d1e.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134072), CType(A.j.re(134076), System.Drawing.FontStyle), CType(A.j.re(134080), System.Drawing.GraphicsUnit), CByte(A.j.re(134084)))
+        Me.__n0cbe2530826620a35c083d1e.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134072), CType(A.j.re(134076), System.Drawing.FontStyle), CType(A.j.re(134080), System.Drawing.GraphicsUnit), CByte(A.j.re(134084)))
         Me.__n0cbe2530826620a35c083d1e.Location = New System.Drawing.Point(A.j.re(134088), A.j.re(134092))
         Me.__n0cbe2530826620a35c083d1e.Name = A.k.sj(304794)
         Me.__n0cbe2530826620a35c083d1e.Size = New System.Drawing.Size(A.j.re(134096), A.j.re(134100))
@@ -944,7 +944,7 @@ Partial Class frm_FormGNL2
         Me.__n2d37035d29adb13da1bc43a5.TabIndex = A.j.re(134184)
         '
         Me.__nf038decc242e73ab95e6a7bc.AutoSize = A.j.re(134188) <> 0
-        Me.__nf038decc242e73ab95e6a7bc.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134192), CType(A.j.re(134196), System.Drawing.FontStyle), CType(A.j.re(134200), System.Drawing.GraphicsUnit), CByte(A.j.re(134204)))
+        Me.__nf038decc242e73ab95e6a7bc.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134192), CType(A.j.re(134196), System.Drawing.FontStyle), CType(A.j.re(134200), System.Drawing.GraphicsUnit), CByte(A.j.re(134204)))
         Me.__nf038decc242e73ab95e6a7bc.Location = New System.Drawing.Point(A.j.re(134208), A.j.re(134212))
         Me.__nf038decc242e73ab95e6a7bc.Name = A.k.sj(304860)
         Me.__nf038decc242e73ab95e6a7bc.Size = New System.Drawing.Size(A.j.re(134216), A.j.re(134220))
@@ -953,7 +953,7 @@ Partial Class frm_FormGNL2
         Me.__nf038decc242e73ab95e6a7bc.Text = A.k.sj(304879)
         '
         Me.__nba3f41a0f9a89d07b7bfb26e.AutoSize = A.j.re(134228) <> 0
-        Me.__nba3f41a0f9a89d07b7bfb26e.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134232), CType(A.j.re(134236), System.Drawing.FontStyle), CType(A.j.re(134240), System.Drawing.GraphicsUnit), CByte(A.j.re(134244)))
+        Me.__nba3f41a0f9a89d07b7bfb26e.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134232), CType(A.j.re(134236), System.Drawing.FontStyle), CType(A.j.re(134240), System.Drawing.GraphicsUnit), CByte(A.j.re(134244)))
         Me.__nba3f41a0f9a89d07b7bfb26e.Location = New System.Drawing.Point(A.j.re(134248), A.j.re(134252))
         Me.__nba3f41a0f9a89d07b7bfb26e.Name = A.k.sj(225208)
         Me.__nba3f41a0f9a89d07b7bfb26e.Size = New System.Drawing.Size(A.j.re(134256), A.j.re(134260))
@@ -961,7 +961,7 @@ Partial Class frm_FormGNL2
         Me.__nba3f41a0f9a89d07b7bfb26e.Text = A.k.sj(392983)
         '
         Me.__nb0dc5c381a7c21a3fa9fdc2b.AutoSize = A.j.re(134268) <> 0
-        Me.__nb0dc5c381a7c21a3fa9fdc2b.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134272), CType(A.j.re(134276), System.Drawing.FontStyle), CType(A.j.re(134280), System.Drawing.GraphicsUnit), CByte(A.j.re(134284)))
+        Me.__nb0dc5c381a7c21a3fa9fdc2b.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134272), CType(A.j.re(134276), System.Drawing.FontStyle), CType(A.j.re(134280), System.Drawing.GraphicsUnit), CByte(A.j.re(134284)))
         Me.__nb0dc5c381a7c21a3fa9fdc2b.Location = New System.Drawing.Point(A.j.re(134288), A.j.re(134292))
         Me.__nb0dc5c381a7c21a3fa9fdc2b.Name = A.k.sj(240651)
         Me.__nb0dc5c381a7c21a3fa9fdc2b.Size = New System.Drawing.Size(A.j.re(134296), A.j.re(134300))
@@ -969,7 +969,7 @@ Partial Class frm_FormGNL2
         Me.__nb0dc5c381a7c21a3fa9fdc2b.Text = A.k.sj(393078)
         '
         Me.__n556fc67dccaa745d4770d698.AutoSize = A.j.re(134308) <> 0
-        Me.__n556fc67dccaa745d4770d698.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134312), CType(A.j.re(134316), System.Drawing.FontStyle), CType(A.j.re(134320), System.Drawing.GraphicsUnit), CByte(A.j.re(134324)))
+        Me.__n556fc67dccaa745d4770d698.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134312), CType(A.j.re(134316), System.Drawing.FontStyle), CType(A.j.re(134320), System.Drawing.GraphicsUnit), CByte(A.j.re(134324)))
         Me.__n556fc67dccaa745d4770d698.Location = New System.Drawing.Point(A.j.re(134328), A.j.re(134332))
         Me.__n556fc67dccaa745d4770d698.Name = A.k.sj(225230)
         Me.__n556fc67dccaa745d4770d698.Size = New System.Drawing.Size(A.j.re(134336), A.j.re(134340))
@@ -977,7 +977,7 @@ Partial Class frm_FormGNL2
         Me.__n556fc67dccaa745d4770d698.Text = A.k.sj(393210)
         '
         Me.__n742ef2bb209e9ea73760a276.Checked = A.j.re(134348) <> 0
-        Me.__n742ef2bb209e9ea73760a276.Format = CType(A.j.re(134352), System.Windows.Forms.DateTimePickerFormat)
+        Me.__n742ef2bb209e9ea73760a276.Format = HiddenPickerFormat(A.j.re(134352))
         Me.__n742ef2bb209e9ea73760a276.Location = New System.Drawing.Point(A.j.re(134356), A.j.re(134360))
         Me.__n742ef2bb209e9ea73760a276.Name = A.k.sj(309966)
         Me.__n742ef2bb209e9ea73760a276.ShowCheckBox = A.j.re(134364) <> 0
@@ -985,7 +985,7 @@ Partial Class frm_FormGNL2
         Me.__n742ef2bb209e9ea73760a276.TabIndex = A.j.re(134376)
         '
         Me.__ne52a17ac92fe77c8d553d5a4.AutoSize = A.j.re(134380) <> 0
-        Me.__ne52a17ac92fe77c8d553d5a4.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134384), CType(A.j.re(134388), System.Drawing.FontStyle), CType(A.j.re(134392), System.Drawing.GraphicsUnit), CByte(A.j.re(134396)))
+        Me.__ne52a17ac92fe77c8d553d5a4.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134384), CType(A.j.re(134388), System.Drawing.FontStyle), CType(A.j.re(134392), System.Drawing.GraphicsUnit), CByte(A.j.re(134396)))
         Me.__ne52a17ac92fe77c8d553d5a4.Location = New System.Drawing.Point(A.j.re(134400), A.j.re(134404))
         Me.__ne52a17ac92fe77c8d553d5a4.Name = A.k.sj(309781)
         Me.__ne52a17ac92fe77c8d553d5a4.Size = New System.Drawing.Size(A.j.re(134408), A.j.re(134412))
@@ -1019,7 +1019,7 @@ Partial Class frm_FormGNL2
         Me.__nffd2b38b328fe2e10d03587f.TabIndex = A.j.re(134476)
         '
         Me.__na8d5dd63fba471ebcb1f3e8f.AutoSize = A.j.re(134480) <> 0
-        Me.__na8d5dd63fba471ebcb1f3e8f.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134484), CType(A.j.re(134488), System.Drawing.FontStyle), CType(A.j.re(134492), System.Drawing.GraphicsUnit), CByte(A.j.re(134496)))
+        Me.__na8d5dd63fba471ebcb1f3e8f.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134484), CType(A.j.re(134488), System.Drawing.FontStyle), CType(A.j.re(134492), System.Drawing.GraphicsUnit), CByte(A.j.re(134496)))
         Me.__na8d5dd63fba471ebcb1f3e8f.Location = New System.Drawing.Point(A.j.re(134500), A.j.re(134504))
         Me.__na8d5dd63fba471ebcb1f3e8f.Name = A.k.sj(393406)
         Me.__na8d5dd63fba471ebcb1f3e8f.Size = New System.Drawing.Size(A.j.re(134508), A.j.re(134512))
@@ -1028,7 +1028,7 @@ Partial Class frm_FormGNL2
         Me.__na8d5dd63fba471ebcb1f3e8f.Text = A.k.sj(393476)
         '
         Me.__n2d88972e9536ba54deed37db.Checked = A.j.re(134520) <> 0
-        Me.__n2d88972e9536ba54deed37db.Format = CType(A.j.re(134524), System.Windows.Forms.DateTimePickerFormat)
+        Me.__n2d88972e9536ba54deed37db.Format = HiddenPickerFormat(A.j.re(134524))
         Me.__n2d88972e9536ba54deed37db.Location = New System.Drawing.Point(A.j.re(134528), A.j.re(134532))
         Me.__n2d88972e9536ba54deed37db.Name = A.k.sj(242330)
         Me.__n2d88972e9536ba54deed37db.ShowCheckBox = A.j.re(134536) <> 0
@@ -1036,7 +1036,7 @@ Partial Class frm_FormGNL2
         Me.__n2d88972e9536ba54deed37db.TabIndex = A.j.re(134548)
         '
         Me.__nee9040f65c341855e070ff43.Checked = A.j.re(134552) <> 0
-        Me.__nee9040f65c341855e070ff43.Format = CType(A.j.re(134556), System.Windows.Forms.DateTimePickerFormat)
+        Me.__nee9040f65c341855e070ff43.Format = HiddenPickerFormat(A.j.re(134556))
         Me.__nee9040f65c341855e070ff43.Location = New System.Drawing.Point(A.j.re(134560), A.j.re(134564))
         Me.__nee9040f65c341855e070ff43.Name = A.k.sj(393555)
         Me.__nee9040f65c341855e070ff43.ShowCheckBox = A.j.re(134568) <> 0
@@ -1044,7 +1044,7 @@ Partial Class frm_FormGNL2
         Me.__nee9040f65c341855e070ff43.TabIndex = A.j.re(134580)
         '
         Me.__n8655173af1ec080de2dae0c6.Checked = A.j.re(134584) <> 0
-        Me.__n8655173af1ec080de2dae0c6.Format = CType(A.j.re(134588), System.Windows.Forms.DateTimePickerFormat)
+        Me.__n8655173af1ec080de2dae0c6.Format = HiddenPickerFormat(A.j.re(134588))
         Me.__n8655173af1ec080de2dae0c6.Location = New System.Drawing.Point(A.j.re(134592), A.j.re(134596))
         Me.__n8655173af1ec080de2dae0c6.Name = A.k.sj(288754)
         Me.__n8655173af1ec080de2dae0c6.ShowCheckBox = A.j.re(134600) <> 0
@@ -1052,7 +1052,7 @@ Partial Class frm_FormGNL2
         Me.__n8655173af1ec080de2dae0c6.TabIndex = A.j.re(134612)
         '
         Me.__n62c5e5f8411632eb7f39af42.AutoSize = A.j.re(134616) <> 0
-        Me.__n62c5e5f8411632eb7f39af42.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134620), CType(A.j.re(134624), System.Drawing.FontStyle), CType(A.j.re(134628), System.Drawing.GraphicsUnit), CByte(A.j.re(134632)))
+        Me.__n62c5e5f8411632eb7f39af42.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134620), CType(A.j.re(134624), System.Drawing.FontStyle), CType(A.j.re(134628), System.Drawing.GraphicsUnit), CByte(A.j.re(134632)))
         Me.__n62c5e5f8411632eb7f39af42.Location = New System.Drawing.Point(A.j.re(134636), A.j.re(134640))
         Me.__n62c5e5f8411632eb7f39af42.Name = A.k.sj(288679)
         Me.__n62c5e5f8411632eb7f39af42.Size = New System.Drawing.Size(A.j.re(134644), A.j.re(134648))
@@ -1061,7 +1061,7 @@ Partial Class frm_FormGNL2
         Me.__n62c5e5f8411632eb7f39af42.Text = A.k.sj(365444)
         '
         Me.__n88a570240d07fd1ed883b7b9.AutoSize = A.j.re(134656) <> 0
-        Me.__n88a570240d07fd1ed883b7b9.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134660), CType(A.j.re(134664), System.Drawing.FontStyle), CType(A.j.re(134668), System.Drawing.GraphicsUnit), CByte(A.j.re(134672)))
+        Me.__n88a570240d07fd1ed883b7b9.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134660), CType(A.j.re(134664), System.Drawing.FontStyle), CType(A.j.re(134668), System.Drawing.GraphicsUnit), CByte(A.j.re(134672)))
         Me.__n88a570240d07fd1ed883b7b9.Location = New System.Drawing.Point(A.j.re(134676), A.j.re(134680))
         Me.__n88a570240d07fd1ed883b7b9.Name = A.k.sj(227493)
         Me.__n88a570240d07fd1ed883b7b9.Size = New System.Drawing.Size(A.j.re(134684), A.j.re(134688))
@@ -1069,7 +1069,7 @@ Partial Class frm_FormGNL2
         Me.__n88a570240d07fd1ed883b7b9.Text = A.k.sj(226183)
         '
         Me.__n067dba1d4cb3765f24fcd163.AutoSize = A.j.re(134696) <> 0
-        Me.__n067dba1d4cb3765f24fcd163.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134700), CType(A.j.re(134704), System.Drawing.FontStyle), CType(A.j.re(134708), System.Drawing.GraphicsUnit), CByte(A.j.re(134712)))
+        Me.__n067dba1d4cb3765f24fcd163.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134700), CType(A.j.re(134704), System.Drawing.FontStyle), CType(A.j.re(134708), System.Drawing.GraphicsUnit), CByte(A.j.re(134712)))
         Me.__n067dba1d4cb3765f24fcd163.Location = New System.Drawing.Point(A.j.re(134716), A.j.re(134720))
         Me.__n067dba1d4cb3765f24fcd163.Name = A.k.sj(288781)
         Me.__n067dba1d4cb3765f24fcd163.Size = New System.Drawing.Size(A.j.re(134724), A.j.re(134728))
@@ -1078,7 +1078,7 @@ Partial Class frm_FormGNL2
         Me.__n067dba1d4cb3765f24fcd163.Text = A.k.sj(365365)
         '
         Me.__n434437dd2e551013d4d24b6c.AutoSize = A.j.re(134736) <> 0
-        Me.__n434437dd2e551013d4d24b6c.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134740), CType(A.j.re(134744), System.Drawing.FontStyle), CType(A.j.re(134748), System.Drawing.GraphicsUnit), CByte(A.j.re(134752)))
+        Me.__n434437dd2e551013d4d24b6c.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134740), CType(A.j.re(134744), System.Drawing.FontStyle), CType(A.j.re(134748), System.Drawing.GraphicsUnit), CByte(A.j.re(134752)))
         Me.__n434437dd2e551013d4d24b6c.Location = New System.Drawing.Point(A.j.re(134756), A.j.re(134760))
         Me.__n434437dd2e551013d4d24b6c.Name = A.k.sj(227710)
         Me.__n434437dd2e551013d4d24b6c.Size = New System.Drawing.Size(A.j.re(134764), A.j.re(134768))
@@ -1086,7 +1086,7 @@ Partial Class frm_FormGNL2
         Me.__n434437dd2e551013d4d24b6c.Text = A.k.sj(225245)
         '
         Me.__n8d7f7d4d96368539325e532f.AutoSize = A.j.re(134776) <> 0
-        Me.__n8d7f7d4d96368539325e532f.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134780), CType(A.j.re(134784), System.Drawing.FontStyle), CType(A.j.re(134788), System.Drawing.GraphicsUnit), CByte(A.j.re(134792)))
+        Me.__n8d7f7d4d96368539325e532f.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134780), CType(A.j.re(134784), System.Drawing.FontStyle), CType(A.j.re(134788), System.Drawing.GraphicsUnit), CByte(A.j.re(134792)))
         Me.__n8d7f7d4d96368539325e532f.Location = New System.Drawing.Point(A.j.re(134796), A.j.re(134800))
         Me.__n8d7f7d4d96368539325e532f.Name = A.k.sj(222828)
         Me.__n8d7f7d4d96368539325e532f.Size = New System.Drawing.Size(A.j.re(134804), A.j.re(134808))
@@ -1095,7 +1095,7 @@ Partial Class frm_FormGNL2
         Me.__n8d7f7d4d96368539325e532f.Text = A.k.sj(393601)
         '
         Me.__nbd6e29718aa3b7dd0d1df56c.AutoSize = A.j.re(134816) <> 0
-        Me.__nbd6e29718aa3b7dd0d1df56c.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134820), CType(A.j.re(134824), System.Drawing.FontStyle), CType(A.j.re(134828), System.Drawing.GraphicsUnit), CByte(A.j.re(134832)))
+        Me.__nbd6e29718aa3b7dd0d1df56c.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134820), CType(A.j.re(134824), System.Drawing.FontStyle), CType(A.j.re(134828), System.Drawing.GraphicsUnit), CByte(A.j.re(134832)))
         Me.__nbd6e29718aa3b7dd0d1df56c.Location = New System.Drawing.Point(A.j.re(134836), A.j.re(134840))
         Me.__nbd6e29718aa3b7dd0d1df56c.Name = A.k.sj(222781)
         Me.__nbd6e29718aa3b7dd0d1df56c.Size = New System.Drawing.Size(A.j.re(134844), A.j.re(134848))
@@ -1103,7 +1103,7 @@ Partial Class frm_FormGNL2
         Me.__nbd6e29718aa3b7dd0d1df56c.Text = A.k.sj(223766)
         '
         Me.__na352b1a99ea9f8e7a2db9014.Checked = A.j.re(134856) <> 0
-        Me.__na352b1a99ea9f8e7a2db9014.Format = CType(A.j.re(134860), System.Windows.Forms.DateTimePickerFormat)
+        Me.__na352b1a99ea9f8e7a2db9014.Format = HiddenPickerFormat(A.j.re(134860))
         Me.__na352b1a99ea9f8e7a2db9014.Location = New System.Drawing.Point(A.j.re(134864), A.j.re(134868))
         Me.__na352b1a99ea9f8e7a2db9014.Name = A.k.sj(393694)
         Me.__na352b1a99ea9f8e7a2db9014.ShowCheckBox = A.j.re(134872) <> 0
@@ -1111,7 +1111,7 @@ Partial Class frm_FormGNL2
         Me.__na352b1a99ea9f8e7a2db9014.TabIndex = A.j.re(134884)
         '
         Me.__n730cf5cef8fe9097fe1f450c.AutoSize = A.j.re(134888) <> 0
-        Me.__n730cf5cef8fe9097fe1f450c.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134892), CType(A.j.re(134896), System.Drawing.FontStyle), CType(A.j.re(134900), System.Drawing.GraphicsUnit), CByte(A.j.re(134904)))
+        Me.__n730cf5cef8fe9097fe1f450c.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134892), CType(A.j.re(134896), System.Drawing.FontStyle), CType(A.j.re(134900), System.Drawing.GraphicsUnit), CByte(A.j.re(134904)))
         Me.__n730cf5cef8fe9097fe1f450c.ForeColor = System.Drawing.Color.Red
         Me.__n730cf5cef8fe9097fe1f450c.Location = New System.Drawing.Point(A.j.re(134908), A.j.re(134912))
         Me.__n730cf5cef8fe9097fe1f450c.Name = A.k.sj(231138)
@@ -1120,7 +1120,7 @@ Partial Class frm_FormGNL2
         Me.__n730cf5cef8fe9097fe1f450c.Text = A.k.sj(222796)
         '
         Me.__nddc33e37775dda87f02e504e.AutoSize = A.j.re(134928) <> 0
-        Me.__nddc33e37775dda87f02e504e.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134932), CType(A.j.re(134936), System.Drawing.FontStyle), CType(A.j.re(134940), System.Drawing.GraphicsUnit), CByte(A.j.re(134944)))
+        Me.__nddc33e37775dda87f02e504e.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134932), CType(A.j.re(134936), System.Drawing.FontStyle), CType(A.j.re(134940), System.Drawing.GraphicsUnit), CByte(A.j.re(134944)))
         Me.__nddc33e37775dda87f02e504e.Location = New System.Drawing.Point(A.j.re(134948), A.j.re(134952))
         Me.__nddc33e37775dda87f02e504e.Name = A.k.sj(393725)
         Me.__nddc33e37775dda87f02e504e.Size = New System.Drawing.Size(A.j.re(134956), A.j.re(134960))
@@ -1129,7 +1129,7 @@ Partial Class frm_FormGNL2
         Me.__nddc33e37775dda87f02e504e.Text = A.k.sj(393787)
         '
         Me.__n951a5261ad98036aba4de65a.AutoSize = A.j.re(134968) <> 0
-        Me.__n951a5261ad98036aba4de65a.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(134972), CType(A.j.re(134976), System.Drawing.FontStyle), CType(A.j.re(134980), System.Drawing.GraphicsUnit), CByte(A.j.re(134984)))
+        Me.__n951a5261ad98036aba4de65a.Font = HiddenFont(A.k.sj(214097), A.j.aaor(134972), CType(A.j.re(134976), System.Drawing.FontStyle), CType(A.j.re(134980), System.Drawing.GraphicsUnit), CByte(A.j.re(134984)))
         Me.__n951a5261ad98036aba4de65a.Location = New System.Drawing.Point(A.j.re(134988), A.j.re(134992))
         Me.__n951a5261ad98036aba4de65a.Name = A.k.sj(223264)
         Me.__n951a5261ad98036aba4de65a.Size = New System.Drawing.Size(A.j.re(134996), A.j.re(135000))
@@ -1137,7 +1137,7 @@ Partial Class frm_FormGNL2
         Me.__n951a5261ad98036aba4de65a.Text = A.k.sj(224384)
         '
         Me.__n4a095b18e3bbcbddb68389e0.AutoSize = A.j.re(135008) <> 0
-        Me.__n4a095b18e3bbcbddb68389e0.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135012), CType(A.j.re(135016), System.Drawing.FontStyle), CType(A.j.re(135020), System.Drawing.GraphicsUnit), CByte(A.j.re(135024)))
+        Me.__n4a095b18e3bbcbddb68389e0.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135012), CType(A.j.re(135016), System.Drawing.FontStyle), CType(A.j.re(135020), System.Drawing.GraphicsUnit), CByte(A.j.re(135024)))
         Me.__n4a095b18e3bbcbddb68389e0.ForeColor = System.Drawing.Color.Red
         Me.__n4a095b18e3bbcbddb68389e0.Location = New System.Drawing.Point(A.j.re(135028), A.j.re(135032))
         Me.__n4a095b18e3bbcbddb68389e0.Name = A.k.sj(224727)
@@ -1180,7 +1180,7 @@ Partial Class frm_FormGNL2
         Me.__n34d9ef9208d1b26bc3c7c614.TabIndex = A.j.re(135128)
         '
         Me.__n3da5c199770b6698291ece54.AutoSize = A.j.re(135132) <> 0
-        Me.__n3da5c199770b6698291ece54.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135136), CType(A.j.re(135140), System.Drawing.FontStyle), CType(A.j.re(135144), System.Drawing.GraphicsUnit), CByte(A.j.re(135148)))
+        Me.__n3da5c199770b6698291ece54.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135136), CType(A.j.re(135140), System.Drawing.FontStyle), CType(A.j.re(135144), System.Drawing.GraphicsUnit), CByte(A.j.re(135148)))
         Me.__n3da5c199770b6698291ece54.Location = New System.Drawing.Point(A.j.re(135152), A.j.re(135156))
         Me.__n3da5c199770b6698291ece54.Name = A.k.sj(393847)
         Me.__n3da5c199770b6698291ece54.Size = New System.Drawing.Size(A.j.re(135160), A.j.re(135164))
@@ -1189,7 +1189,7 @@ Partial Class frm_FormGNL2
         Me.__n3da5c199770b6698291ece54.Text = A.k.sj(393905)
         '
         Me.__nc79b932e1e1da3c0e098e5ad.AutoSize = A.j.re(135172) <> 0
-        Me.__nc79b932e1e1da3c0e098e5ad.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135176), CType(A.j.re(135180), System.Drawing.FontStyle), CType(A.j.re(135184), System.Drawing.GraphicsUnit), CByte(A.j.re(135188)))
+        Me.__nc79b932e1e1da3c0e098e5ad.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135176), CType(A.j.re(135180), System.Drawing.FontStyle), CType(A.j.re(135184), System.Drawing.GraphicsUnit), CByte(A.j.re(135188)))
         Me.__nc79b932e1e1da3c0e098e5ad.Location = New System.Drawing.Point(A.j.re(135192), A.j.re(135196))
         Me.__nc79b932e1e1da3c0e098e5ad.Name = A.k.sj(226168)
         Me.__nc79b932e1e1da3c0e098e5ad.Size = New System.Drawing.Size(A.j.re(135200), A.j.re(135204))
@@ -1197,7 +1197,7 @@ Partial Class frm_FormGNL2
         Me.__nc79b932e1e1da3c0e098e5ad.Text = A.k.sj(225203)
         '
         Me.__n452ba1ddef80246c48be7690.AutoSize = A.j.re(135212) <> 0
-        Me.__n452ba1ddef80246c48be7690.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135216), CType(A.j.re(135220), System.Drawing.FontStyle), CType(A.j.re(135224), System.Drawing.GraphicsUnit), CByte(A.j.re(135228)))
+        Me.__n452ba1ddef80246c48be7690.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135216), CType(A.j.re(135220), System.Drawing.FontStyle), CType(A.j.re(135224), System.Drawing.GraphicsUnit), CByte(A.j.re(135228)))
         Me.__n452ba1ddef80246c48be7690.ForeColor = System.Drawing.Color.Red
         Me.__n452ba1ddef80246c48be7690.Location = New System.Drawing.Point(A.j.re(135232), A.j.re(135236))
         Me.__n452ba1ddef80246c48be7690.Name = A.k.sj(233613)
@@ -1206,7 +1206,7 @@ Partial Class frm_FormGNL2
         Me.__n452ba1ddef80246c48be7690.Text = A.k.sj(222796)
         '
         Me.__n68aa2e2ee5dff96e3355e6c7.AutoSize = A.j.re(135252) <> 0
-        Me.__n68aa2e2ee5dff96e3355e6c7.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135256), CType(A.j.re(135260), System.Drawing.FontStyle), CType(A.j.re(135264), System.Drawing.GraphicsUnit), CByte(A.j.re(135268)))
+        Me.__n68aa2e2ee5dff96e3355e6c7.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135256), CType(A.j.re(135260), System.Drawing.FontStyle), CType(A.j.re(135264), System.Drawing.GraphicsUnit), CByte(A.j.re(135268)))
         Me.__n68aa2e2ee5dff96e3355e6c7.ForeColor = System.Drawing.Color.Red
         Me.__n68aa2e2ee5dff96e3355e6c7.Location = New System.Drawing.Point(A.j.re(135272), A.j.re(135276))
         Me.__n68aa2e2ee5dff96e3355e6c7.Name = A.k.sj(230435)
@@ -1239,7 +1239,7 @@ Partial Class frm_FormGNL2
         Me.__n83891d7fe85c33e52c8b4e58.Size = New System.Drawing.Size(A.j.re(135340), A.j.re(135344))
         Me.__n83891d7fe85c33e52c8b4e58.TabIndex = A.j.re(135348)
         '
-        Me.__n2f0fd1e89b8de1d57292742e.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135352), CType(A.j.re(135356), System.Drawing.FontStyle), CType(A.j.re(135360), System.Drawing.GraphicsUnit), CByte(A.j.re(135364)))
+        Me.__n2f0fd1e89b8de1d57292742e.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135352), CType(A.j.re(135356), System.Drawing.FontStyle), CType(A.j.re(135360), System.Drawing.GraphicsUnit), CByte(A.j.re(135364)))
         Me.__n2f0fd1e89b8de1d57292742e.Location = New System.Drawing.Point(A.j.re(135368), A.j.re(135372))
         Me.__n2f0fd1e89b8de1d57292742e.Name = A.k.sj(393982)
         Me.__n2f0fd1e89b8de1d57292742e.Size = New System.Drawing.Size(A.j.re(135376), A.j.re(135380))
@@ -1247,7 +1247,7 @@ Partial Class frm_FormGNL2
         Me.__n2f0fd1e89b8de1d57292742e.Tag = A.k.sj(242254)
         Me.__n2f0fd1e89b8de1d57292742e.Text = A.k.sj(242287)
         '
-        Me.__n7cb7c4547cf2653590d7a9ac.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135388), CType(A.j.re(135392), System.Drawing.FontStyle), CType(A.j.re(135396), System.Drawing.GraphicsUnit), CByte(A.j.re(135400)))
+        Me.__n7cb7c4547cf2653590d7a9ac.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135388), CType(A.j.re(135392), System.Drawing.FontStyle), CType(A.j.re(135396), System.Drawing.GraphicsUnit), CByte(A.j.re(135400)))
         Me.__n7cb7c4547cf2653590d7a9ac.Location = New System.Drawing.Point(A.j.re(135404), A.j.re(135408))
         Me.__n7cb7c4547cf2653590d7a9ac.Name = A.k.sj(242349)
         Me.__n7cb7c4547cf2653590d7a9ac.Size = New System.Drawing.Size(A.j.re(135412), A.j.re(135416))
@@ -1256,16 +1256,16 @@ Partial Class frm_FormGNL2
         Me.__n7cb7c4547cf2653590d7a9ac.Text = A.k.sj(242387)
         '
         Me.__n8f11b05da785e43e713d0377.AutoSize = A.j.re(135424) <> 0
-        Me.__n8f11b05da785e43e713d0377.Font = New System.Drawing.Font(A.k.sj(214097), A.j.aaor(135428), CType(A.j.re(135432), System.Drawing.FontStyle), CType(A.j.re(135436), System.Drawing.GraphicsUnit), CByte(A.j.re(135440)))
+        Me.__n8f11b05da785e43e713d0377.Font = HiddenFont(A.k.sj(214097), A.j.aaor(135428), CType(A.j.re(135432), System.Drawing.FontStyle), CType(A.j.re(135436), System.Drawing.GraphicsUnit), CByte(A.j.re(135440)))
         Me.__n8f11b05da785e43e713d0377.Location = New System.Drawing.Point(A.j.re(135444), A.j.re(135448))
         Me.__n8f11b05da785e43e713d0377.Name = A.k.sj(237294)
         Me.__n8f11b05da785e43e713d0377.Size = New System.Drawing.Size(A.j.re(135452), A.j.re(135456))
         Me.__n8f11b05da785e43e713d0377.TabIndex = A.j.re(135460)
         Me.__n8f11b05da785e43e713d0377.Text = A.k.sj(242541)
-        Me.__n8f11b05da785e43e713d0377.TextAlign = CType(A.j.re(135464), System.Drawing.ContentAlignment)
+        Me.__n8f11b05da785e43e713d0377.TextAlign = HiddenAlignment(A.j.re(135464))
         '
         Me.__ne77b9a9ae9e30b0dbdb6f510.AutoSize = A.j.re(135468) <> 0
-        Me.__ne77b9a9ae9e30b0dbdb6f510.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(135472), CType(A.j.re(135476), System.Drawing.FontStyle), CType(A.j.re(135480), System.Drawing.GraphicsUnit), CByte(A.j.re(135484)))
+        Me.__ne77b9a9ae9e30b0dbdb6f510.Font = HiddenFont(A.k.sj(214836), A.j.aaor(135472), CType(A.j.re(135476), System.Drawing.FontStyle), CType(A.j.re(135480), System.Drawing.GraphicsUnit), CByte(A.j.re(135484)))
         Me.__ne77b9a9ae9e30b0dbdb6f510.ForeColor = System.Drawing.Color.Green
         Me.__ne77b9a9ae9e30b0dbdb6f510.Location = New System.Drawing.Point(A.j.re(135488), A.j.re(135492))
         Me.__ne77b9a9ae9e30b0dbdb6f510.Margin = New System.Windows.Forms.Padding(A.j.re(135496), A.j.re(135500), A.j.re(135504), A.j.re(135508))
@@ -1273,12 +1273,12 @@ Partial Class frm_FormGNL2
         Me.__ne77b9a9ae9e30b0dbdb6f510.Size = New System.Drawing.Size(A.j.re(135512), A.j.re(135516))
         Me.__ne77b9a9ae9e30b0dbdb6f510.TabIndex = A.j.re(135520)
         Me.__ne77b9a9ae9e30b0dbdb6f510.Text = A.k.sj(394015)
-        Me.__ne77b9a9ae9e30b0dbdb6f510.TextAlign = CType(A.j.re(135524), System.Drawing.ContentAlignment)
+        Me.__ne77b9a9ae9e30b0dbdb6f510.TextAlign = HiddenAlignment(A.j.re(135524))
         '
         Me.__n67586e98fad27da0b9968bc0.BackColor = System.Drawing.Color.Transparent
-        Me.__n67586e98fad27da0b9968bc0.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(135528), CType(A.j.re(135532), System.Drawing.FontStyle), CType(A.j.re(135536), System.Drawing.GraphicsUnit), CByte(A.j.re(135540)))
+        Me.__n67586e98fad27da0b9968bc0.Font = HiddenFont(A.k.sj(214836), A.j.aaor(135528), CType(A.j.re(135532), System.Drawing.FontStyle), CType(A.j.re(135536), System.Drawing.GraphicsUnit), CByte(A.j.re(135540)))
         Me.__n67586e98fad27da0b9968bc0.Image = My.Resources.save
-        Me.__n67586e98fad27da0b9968bc0.ImageAlign = CType(A.j.re(135544), System.Drawing.ContentAlignment)
+        Me.__n67586e98fad27da0b9968bc0.ImageAlign = HiddenAlignment(A.j.re(135544))
         Me.__n67586e98fad27da0b9968bc0.Location = New System.Drawing.Point(A.j.re(135548), A.j.re(135552))
         Me.__n67586e98fad27da0b9968bc0.Name = A.k.sj(218966)
         Me.__n67586e98fad27da0b9968bc0.Size = New System.Drawing.Size(A.j.re(135556), A.j.re(135560))
@@ -1287,9 +1287,9 @@ Partial Class frm_FormGNL2
         Me.__n67586e98fad27da0b9968bc0.UseVisualStyleBackColor = A.j.re(135568) <> 0
         '
         Me.__nca358758f6d27e6cf4527293.BackColor = System.Drawing.Color.Transparent
-        Me.__nca358758f6d27e6cf4527293.Font = New System.Drawing.Font(A.k.sj(214836), A.j.aaor(135572), CType(A.j.re(135576), System.Drawing.FontStyle), CType(A.j.re(135580), System.Drawing.GraphicsUnit), CByte(A.j.re(135584)))
+        Me.__nca358758f6d27e6cf4527293.Font = HiddenFont(A.k.sj(214836), A.j.aaor(135572), CType(A.j.re(135576), System.Drawing.FontStyle), CType(A.j.re(135580), System.Drawing.GraphicsUnit), CByte(A.j.re(135584)))
         Me.__nca358758f6d27e6cf4527293.Image = My.Resources.close
-        Me.__nca358758f6d27e6cf4527293.ImageAlign = CType(A.j.re(135588), System.Drawing.ContentAlignment)
+        Me.__nca358758f6d27e6cf4527293.ImageAlign = HiddenAlignment(A.j.re(135588))
         Me.__nca358758f6d27e6cf4527293.Location = New System.Drawing.Point(A.j.re(135592), A.j.re(135596))
         Me.__nca358758f6d27e6cf4527293.Name = A.k.sj(242637)
         Me.__nca358758f6d27e6cf4527293.Size = New System.Drawing.Size(A.j.re(135600), A.j.re(135604))

@@ -298,7 +298,7 @@ Partial Class frm_FormGNL3
         'lbl_DigiSignBy
         '
         Me.lbl_DigiSignBy.AutoSize = True
-        Me.lbl_DigiSignBy.Font = New System.Drawing.Font("Tahoma", A.j.aaor(138020), CType(A.j.re(138024), System.Drawing.FontStyle), CType(A.j.re(138028), System.Drawing.GraphicsUnit), CType(A.j.re(138032), Byte))
+        Me.lbl_DigiSignBy.Font = HiddenFont("Tahoma", A.j.aaor(138020), CType(A.j.re(138024), System.Drawing.FontStyle), CType(A.j.re(138028), System.Drawing.GraphicsUnit), CType(A.j.re(138032), Byte))
         Me.lbl_DigiSignBy.Location = New System.Drawing.Point(A.j.re(138036), A.j.re(138040))
         Me.lbl_DigiSignBy.Name = "lbl_DigiSignBy"
         Me.lbl_DigiSignBy.Size = New System.Drawing.Size(A.j.re(138044), A.j.re(138048))
@@ -383,7 +383,7 @@ Partial Class frm_FormGNL3
         Me.lbl_Consent.TabIndex = 21
         Me.lbl_Consent.Tag = "CONSENT"
         Me.lbl_Consent.Text = "Consent"
-        Me.lbl_Consent.TextAlign = CType(A.j.re(138288), System.Drawing.ContentAlignment)
+        Me.lbl_Consent.TextAlign = HiddenAlignment(A.j.re(138288))
         '
         'dtp_DateOfBoardReso
         '
@@ -595,7 +595,7 @@ Partial Class frm_FormGNL3
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Arial Black", A.j.aaor(138928), CType(A.j.re(138932), System.Drawing.FontStyle), CType(A.j.re(138936), System.Drawing.GraphicsUnit), CType(A.j.re(138940), Byte))
+        Me.Label1.Font = HiddenFont("Arial Black", A.j.aaor(138928), CType(A.j.re(138932), System.Drawing.FontStyle), CType(A.j.re(138936), System.Drawing.GraphicsUnit), CType(A.j.re(138940), Byte))
         Me.Label1.ForeColor = System.Drawing.Color.Green
         Me.Label1.Location = New System.Drawing.Point(13, 6)
         Me.Label1.Margin = New System.Windows.Forms.Padding(A.j.re(138952), A.j.re(138956), A.j.re(138960), A.j.re(138964))
@@ -603,7 +603,7 @@ Partial Class frm_FormGNL3
         Me.Label1.Size = New System.Drawing.Size(58, 13)
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "FORM GNL3"
-        Me.Label1.TextAlign = CType(A.j.re(138980), System.Drawing.ContentAlignment)
+        Me.Label1.TextAlign = HiddenAlignment(A.j.re(138980))
         '
         'btn_save
         '
