@@ -6,10 +6,19 @@ Partial Public Class frm_FormGNL2
     Private Const Tbl_SPR_LANGUAGE As String = ""
     Private Const Tbl_SPR As String = ""
     Private Const Tbl_ADRS_AdtRpt As String = ""
-    Private Const gsCPNY_FSC As String = ""
+    ' The company's financial year and the company worked on (as GlobalVariables and CLSCompny hold them).
+    Private ReadOnly Property gsCPNY_FSC As Integer
+        Get
+            Return GlobalVariables.CurrentYear
+        End Get
+    End Property
     Private Const sFrm_AdtYrEndDate As String = ""
     Friend WithEvents rad_AdtYrEndDate As New RadioButton
-    Private Const gsCPNY_CODE As String = ""
+    Private ReadOnly Property gsCPNY_CODE As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const AppThaiBroker As String = ""
     Private Const sEmpty As String = ""
     Private Const FrmType48 As Integer = 0
