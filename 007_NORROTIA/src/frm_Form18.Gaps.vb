@@ -91,7 +91,7 @@ Partial Class frm_Form18
         Return Nothing
     End Function
     Private X_combo_value As Object
-    Private _Form18_Roc_Co_Regn_No As String
+    Private _Form18_Roc_Co_Regn_No As String = ""
     Private _Form18_Roc_State As Object
     Private _ds_Designation As Object
     Private _ds_Form66_Roc As Object
