@@ -2,10 +2,16 @@
 ' Where nothing shows what a step does, its body is empty and says so.
 Partial Public Class frm_FormGNL2
 
-    ''' <summary>A control's value for a record field: the value, or the default when it has none.</summary>
+    ''' <summary>
+    ''' A control's value for a record field: the value, or the default when it has none. The callers
+    ''' pass a control's Tag (the ID of its saved row) for the numeric ID, so an empty default gives 0 (a new row).
+    ''' </summary>
     Private NotInheritable Class FormUtil
         Friend Shared Function AddValue(ByVal value As Object, ByVal defaultValue As Object) As Object
-            If value Is Nothing OrElse IsDBNull(value) OrElse value.ToString.Trim.Length = 0 Then Return defaultValue
+            If value Is Nothing OrElse IsDBNull(value) OrElse value.ToString.Trim.Length = 0 Then
+                If defaultValue Is Nothing OrElse defaultValue.ToString.Length = 0 Then Return 0
+                Return defaultValue
+            End If
             Return value
         End Function
     End Class
@@ -36,8 +42,13 @@ Partial Public Class frm_FormGNL2
     Private Sub Uploadtemp()
     End Sub
 
-    ''' <summary>Elements beyond the standard ones; the form defines none.</summary>
+    ''' <summary>
+    ''' The form's own element beyond the standard ones: its header row (period, form type, year),
+    ''' which Save_Data stages in the same business object, so the insert sends it with the rows.
+    ''' </summary>
     Private Sub AddElementsCustom()
+        bll = oBLL
+        Save_Data()
     End Sub
 
     ''' <summary>Keeps the id of the record just saved as the one the screen shows.</summary>
