@@ -6,10 +6,19 @@ Partial Public Class frm_FormGNL2
     Private Const Tbl_SPR_LANGUAGE As String = ""
     Private Const Tbl_SPR As String = ""
     Private Const Tbl_ADRS_AdtRpt As String = ""
-    Private Const gsCPNY_FSC As String = ""
+    ' The company's financial year and the company worked on (as GlobalVariables and CLSCompny hold them).
+    Private ReadOnly Property gsCPNY_FSC As Integer
+        Get
+            Return GlobalVariables.CurrentYear
+        End Get
+    End Property
     Private Const sFrm_AdtYrEndDate As String = ""
     Friend WithEvents rad_AdtYrEndDate As New RadioButton
-    Private Const gsCPNY_CODE As String = ""
+    Private ReadOnly Property gsCPNY_CODE As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const AppThaiBroker As String = ""
     Private Const sEmpty As String = ""
     Private Const FrmType48 As Integer = 0
@@ -85,3 +94,25 @@ Partial Public Class frm_FormGNL2
     End Class
     Private Const TypeCode As String = ""
 End Class
+
+' The GNL-2 and GNL-3 designers give some fonts a hidden family and size (A.k.sj / A.j.aaor) and some
+' labels and pickers a hidden alignment or format (A.j.re), whose stand-ins hand out "" and 0. A font of size 0 cannot be made,
+' so such a font stays the default one.
+Friend Module HiddenFonts
+    Friend Function HiddenFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As FontStyle, ByVal unit As GraphicsUnit, ByVal gdiCharSet As Byte) As Font
+        If emSize <= 0 Then Return Control.DefaultFont
+        Return New Font(familyName, emSize, style, unit, gdiCharSet)
+    End Function
+
+    ' A hidden text alignment (A.j.re) is 0, which no ContentAlignment holds: such a control keeps its default alignment.
+    Friend Function HiddenAlignment(ByVal value As Integer) As ContentAlignment
+        If value = 0 Then Return ContentAlignment.TopLeft
+        Return CType(value, ContentAlignment)
+    End Function
+
+    ' A hidden date format (A.j.re) is 0, which no DateTimePickerFormat holds: such a picker keeps its default (Long) format.
+    Friend Function HiddenPickerFormat(ByVal value As Integer) As DateTimePickerFormat
+        If value = 0 Then Return DateTimePickerFormat.Long
+        Return CType(value, DateTimePickerFormat)
+    End Function
+End Module
