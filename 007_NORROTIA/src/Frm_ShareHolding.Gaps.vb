@@ -357,7 +357,13 @@ Partial Class Frm_ShareHolding
     Private Delegate Sub FillData_FIIDTL_BG_Call(ByVal sender As Object, ByVal e As EventArgs)
     Private strYear As Object
     Private tabAddInfo As Object
-    Private tlbar As Object
+    ''' <summary>The sheet's toolbar; its first button is the New button that SendOption shows or hides by year.</summary>
+    Private tlbar As ToolBar = NewToolbar()
+    Private Shared Function NewToolbar() As ToolBar
+        Dim t As New ToolBar
+        t.Buttons.Add("New")
+        Return t
+    End Function
     Friend WithEvents txtCell1 As New TextBox
     Friend WithEvents txtCell10 As New TextBox
     Friend WithEvents txtCell100 As New TextBox

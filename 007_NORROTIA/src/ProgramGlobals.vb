@@ -207,7 +207,12 @@ End Class
 ''' <summary>The company the user is working on.</summary>
 Public NotInheritable Class CLSCompny
     Public Shared c_CompId As Integer
-    Public Shared c_CoRegNo As String = ""
+    ''' <summary>The company's number in the program's register, which the e-form launchers pass as its id.</summary>
+    Public Shared ReadOnly Property c_CoRegNo As String
+        Get
+            Return CStr(c_CompId)
+        End Get
+    End Property
     Public Shared c_CoName As String = ""
     Public Shared xmlFilepath As String = ""
     Public Shared FinancialYearSet As Boolean
