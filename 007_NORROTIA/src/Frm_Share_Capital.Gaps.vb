@@ -40,10 +40,11 @@ Partial Class Frm_Share_Capital
     End Sub
     Private Fyear As Object
     Private FyearBack As Object
-    Private G7 As Object
-    Private G7D As Object
-    Private G7Filter As Object
-    Private G7Filter2 As Object
+    ' The sheet's parent and detail table names and their row filters are names the code hides: plain stand-ins holding "".
+    Private G7 As String = ""
+    Private G7D As String = ""
+    Private G7Filter As String = ""
+    Private G7Filter2 As String = ""
     Friend WithEvents GetTextBox_Azioni_Di_Rispar_55 As New TextBox
     Friend WithEvents GetTextBox_Azioni_Interamente_Liberate_Soci As New TextBox
     Friend WithEvents GetTextBox_Azioni_Li_Rispar_56 As New TextBox
