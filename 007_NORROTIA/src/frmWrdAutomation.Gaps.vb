@@ -1,13 +1,29 @@
 ' Members that the pieces of frmWrdAutomation use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frmWrdAutomation
+    ''' <summary>The drafting screens kept open once: the board meeting and the minutes extract
+    ''' (later clicks find them here), and the document editor.</summary>
     Friend NotInheritable Class BrasatiaMDIBaseForm
-        Public Shared objfrmBoardMeeting As Object
-        Public Shared objfrmExtractMinut As Object
+        Public Shared objfrmBoardMeeting As frm_BoardMeeting
+        Public Shared objfrmExtractMinut As frm_ExtractMinutBM
         Public Shared DocWrdEditor1 As Object
     End Class
+    ''' <summary>The company and year the board-meeting documents are looked up for.</summary>
     Friend NotInheritable Class Web23ACBLL
-        Public Shared BoardMeeting_Word_Property As Object
-        Public Shared GlobalData As Object
+        Friend NotInheritable Class BoardMeeting_Word_Property
+            ' The condition on the company the board-meeting documents are kept under (the
+            ' CompanyCode column frm_ExportList reads BOARD_MEETING_WORD by); the company id follows.
+            Public Shared ReadOnly AuthorisedCapital As String = "CompanyCode="
+        End Class
+        Friend NotInheritable Class GlobalData
+            Public Shared Function CompanyId() As Integer
+                Return CLSCompny.c_CompId
+            End Function
+            Public Shared ReadOnly Property FinancialYear As Integer
+                Get
+                    Return Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
+                End Get
+            End Property
+        End Class
     End Class
 End Class

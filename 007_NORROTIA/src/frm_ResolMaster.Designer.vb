@@ -194,9 +194,9 @@ Partial Class frm_ResolMaster
         Me.txt_Name.Location = New System.Drawing.Point(125, 19)
         Me.txt_Name.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_Name.MandatoryField = False
-        Me.txt_Name.Max = ""
+        Me.txt_Name.Max = 0
         Me.txt_Name.MaxLength = 250
-        Me.txt_Name.Min = ""
+        Me.txt_Name.Min = 0
         Me.txt_Name.Name = "txt_Name"
         Me.txt_Name.OnEnterBackMoveFocus = False
         Me.txt_Name.OnLeftRightMoveFocus = False
@@ -426,9 +426,9 @@ Partial Class frm_ResolMaster
         Me.txt_restype.Location = New System.Drawing.Point(125, 53)
         Me.txt_restype.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_restype.MandatoryField = False
-        Me.txt_restype.Max = ""
+        Me.txt_restype.Max = 0
         Me.txt_restype.MaxLength = 250
-        Me.txt_restype.Min = ""
+        Me.txt_restype.Min = 0
         Me.txt_restype.Name = "txt_restype"
         Me.txt_restype.OnEnterBackMoveFocus = False
         Me.txt_restype.OnLeftRightMoveFocus = False
@@ -488,9 +488,9 @@ Partial Class frm_ResolMaster
         Me.txt_heading.Location = New System.Drawing.Point(125, 87)
         Me.txt_heading.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_heading.MandatoryField = False
-        Me.txt_heading.Max = ""
+        Me.txt_heading.Max = 0
         Me.txt_heading.MaxLength = 250
-        Me.txt_heading.Min = ""
+        Me.txt_heading.Min = 0
         Me.txt_heading.Name = "txt_heading"
         Me.txt_heading.OnEnterBackMoveFocus = False
         Me.txt_heading.OnLeftRightMoveFocus = False

@@ -15,14 +15,15 @@ Partial Class frm_TempMaslist
     Friend from_toob As frm_TempBookmark
     Friend frm_leftMinut As frm_PanelleftMinut
     Friend frm_Rright As frm_RightPanel
-    Friend TABLE_W23AC_WORD_TEMPLATE_MASTER As Object
+    ' The table and columns WordUtility_DAL's GetTemplateMasterlist returns (select * from TemplateMas).
+    Friend Const TABLE_W23AC_WORD_TEMPLATE_MASTER As String = "TemplateMas"
     ' A stored value as list text: Nothing and DBNull give "".
     Friend Function DDUW(ByVal value As Object) As String
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
         Return CStr(value)
     End Function
-    Friend COLUMN_TemplateName As Object
-    Friend COLUMN_FlagN3 As Object
+    Friend Const COLUMN_TemplateName As String = "TemplateName"
+    Friend Const COLUMN_FlagN3 As String = "FlagN3"
     Friend Sub VUDL(ParamArray args() As Object)
     End Sub
 End Class
