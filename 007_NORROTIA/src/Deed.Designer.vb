@@ -37,10 +37,10 @@ Partial Class Deed
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.lvw_list)
-        Me.GroupBox1.Location = New System.Drawing.Point(646448, 646452)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 37)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(646456, 646460)
-        Me.GroupBox1.TabIndex = 646464
+        Me.GroupBox1.Size = New System.Drawing.Size(490, 443)
+        Me.GroupBox1.TabIndex = 3
         Me.GroupBox1.TabStop = False
         '
         'lvw_list
@@ -48,45 +48,45 @@ Partial Class Deed
         Me.lvw_list.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader3})
         Me.lvw_list.FullRowSelect = True
         Me.lvw_list.HideSelection = False
-        Me.lvw_list.Location = New System.Drawing.Point(646492, 646496)
+        Me.lvw_list.Location = New System.Drawing.Point(29, 25)
         Me.lvw_list.Name = "lvw_list"
-        Me.lvw_list.Size = New System.Drawing.Size(646500, 646504)
-        Me.lvw_list.TabIndex = 646508
+        Me.lvw_list.Size = New System.Drawing.Size(433, 402)
+        Me.lvw_list.TabIndex = 3
         Me.lvw_list.UseCompatibleStateImageBehavior = False
         Me.lvw_list.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader1
         '
         Me.ColumnHeader1.Text = "Company Code"
-        Me.ColumnHeader1.Width = 646520
+        Me.ColumnHeader1.Width = 400
         '
         'ColumnHeader3
         '
         Me.ColumnHeader3.Text = "File Name"
-        Me.ColumnHeader3.Width = 646524
+        Me.ColumnHeader3.Width = 158
         '
         'btn_Close
         '
         Me.btn_Close.BackColor = System.Drawing.Color.Transparent
-        Me.btn_Close.Font = New System.Drawing.Font("Microsoft Sans Serif", 646528, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btn_Close.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.btn_Close.Location = New System.Drawing.Point(646548, 646552)
+        Me.btn_Close.Location = New System.Drawing.Point(413, 507)
         Me.btn_Close.Name = "btn_Close"
-        Me.btn_Close.Size = New System.Drawing.Size(646556, 646560)
-        Me.btn_Close.TabIndex = 646564
+        Me.btn_Close.Size = New System.Drawing.Size(89, 26)
+        Me.btn_Close.TabIndex = 2
         Me.btn_Close.Text = "Close"
         Me.btn_Close.UseVisualStyleBackColor = False
         '
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 646576, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.Color.Green
-        Me.Label1.Location = New System.Drawing.Point(646592, 646596)
+        Me.Label1.Location = New System.Drawing.Point(9, 0)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(646600, 646604)
-        Me.Label1.TabIndex = 646608
+        Me.Label1.Size = New System.Drawing.Size(70, 20)
+        Me.Label1.TabIndex = 5
         Me.Label1.Text = "             "
         '
         'txt_search
@@ -108,39 +108,39 @@ Partial Class Deed
         Me.txt_search.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_search.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_search.ListView = Me.lvw_list
-        Me.txt_search.Location = New System.Drawing.Point(646632, 646636)
+        Me.txt_search.Location = New System.Drawing.Point(91, 510)
         Me.txt_search.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_search.MandatoryField = False
-        Me.txt_search.Max = CType(646644, Long)
-        Me.txt_search.MaxLength = 646652
-        Me.txt_search.Min = CType(646656, Long)
+        Me.txt_search.Max = CType(0, Long)
+        Me.txt_search.MaxLength = 15
+        Me.txt_search.Min = CType(0, Long)
         Me.txt_search.Name = "txt_search"
         Me.txt_search.OnEnterBackMoveFocus = False
         Me.txt_search.OnLeftRightMoveFocus = False
         Me.txt_search.Precision = WebControl.WebTextBox.PRECISION_SETTINGS.ZERO
         Me.txt_search.RegularExpression = Nothing
         Me.txt_search.RegularExpressionErrorMessage = Nothing
-        Me.txt_search.SearchColumnIndex = 646676
+        Me.txt_search.SearchColumnIndex = 0
         Me.txt_search.ShowHelp = False
         Me.txt_search.ShowMessage = False
-        Me.txt_search.Size = New System.Drawing.Size(646688, 646692)
-        Me.txt_search.TabIndex = 646696
+        Me.txt_search.Size = New System.Drawing.Size(147, 21)
+        Me.txt_search.TabIndex = 64
         '
         'Label20
         '
         Me.Label20.AutoSize = True
-        Me.Label20.Font = New System.Drawing.Font("Microsoft Sans Serif", 646704, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label20.Location = New System.Drawing.Point(646720, 646724)
+        Me.Label20.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label20.Location = New System.Drawing.Point(10, 513)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(646728, 646732)
-        Me.Label20.TabIndex = 646736
+        Me.Label20.Size = New System.Drawing.Size(75, 18)
+        Me.Label20.TabIndex = 65
         Me.Label20.Text = "             "
         '
         'Deed
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(646740, 646744)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(646752, 646756)
+        Me.ClientSize = New System.Drawing.Size(521, 545)
         Me.Controls.Add(Me.txt_search)
         Me.Controls.Add(Me.Label20)
         Me.Controls.Add(Me.Label1)

@@ -319,7 +319,7 @@ Partial Class frmWrdAutomation
         Me.Controls.Add(Me.CustomMenuUtilities)
         Me.Controls.Add(Me.DockPanel1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.IsMdiContainer = False
+        Me.IsMdiContainer = True
         Me.KeyPreview = True
         Me.Name = "frmWrdAutomation"
         Me.Text = "Home"
