@@ -110,7 +110,7 @@ Partial Public Class frm_BoardMeeting
         Dim DsTmpl As DataSet = oWordClass.GetTemplateMasterBoardMeeting '<--Filter Flag_id =2 
         oWordClass = Nothing
 
-        Dim drTmpl() As DataRow = DsTmpl.Tables("TemplateMaster").Select("Flag_id=2")
+        Dim drTmpl() As DataRow = DsTmpl.Tables("TemplateMas").Select("TempTypeN=2")
         If drTmpl.Length = 0 Then
             ' The same oWordClass must stay alive from here through InsertTemplateWithNode, since
             ' AddTemplateMas and each AddTempNodeData build up state on it.

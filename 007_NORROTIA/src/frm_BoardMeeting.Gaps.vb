@@ -56,8 +56,14 @@ Partial Class frm_BoardMeeting
         Return CBool(value)
     End Function
     Friend NotInheritable Class RegisClient
-        Public Const CurrentCommID As String = ""
-        Public Const CurrentSchemaID As String = ""
+        ' The committee the screen is opened for; none (template mode) when opened from the menu.
+        Public Const CurrentCommID As Integer = 0
+        ' The company whose records the calls read (every caller passes it as the compId).
+        Public Shared ReadOnly Property CurrentSchemaID As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
     End Class
     Friend Sub SaveResolution(ByVal arg1 As Object)
     End Sub
