@@ -4,10 +4,11 @@
 Partial Class CommiteeUpdate
     Friend pCommiteeMasterUp As Frm_CommiteeMaster
     Friend sCommiteeMaster As Object
+    ' The committee table and columns the committee BLL reads back (tblMeeting, CommitteeName, ID).
     Friend NotInheritable Class CommiteeTable
-        Public Shared NAME As Object
-        Public Shared COMMITEE As Object
-        Public Shared COMMITEEMASTER_ID As Object
+        Public Const NAME As String = "tblMeeting"
+        Public Const COMMITEE As String = "CommitteeName"
+        Public Const COMMITEEMASTER_ID As String = "ID"
     End Class
     Friend CommiteeUpdateNodeName As Object
     Friend MDIparent1 As Object
