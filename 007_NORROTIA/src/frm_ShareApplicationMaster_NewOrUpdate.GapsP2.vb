@@ -4,9 +4,24 @@
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class frm_ShareApplicationMaster_NewOrUpdate
     Friend WithEvents FmShareApplicationMDI As New Form
-    Private Const ProjectSetting As String = ""
-    Private Const getCompMasId As String = ""
-    Private Const m_Union As String = ""
+    ' The message caption: the program's name.
+    Private ReadOnly Property ProjectSetting As String
+        Get
+            Return MyVariables.ProjectName
+        End Get
+    End Property
+    ' The company being worked on.
+    Private ReadOnly Property getCompMasId As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
+    ' The company whose rows the lists load (set by Sendoption).
+    Private ReadOnly Property m_Union As Integer
+        Get
+            Return m_idCompany
+        End Get
+    End Property
 
     ' A database value as text; "" for a null.
     Private Function getStr(ByVal value As Object) As String

@@ -81,7 +81,7 @@ Partial Class frm_issuedcaptial
         'lblphone
         '
         Me.lblphone.AutoSize = True
-        Me.lblphone.Font = New System.Drawing.Font(resources.GetString("lblphone.Font"), CType(resources.GetObject("lblphone.Font"), Single), CType(resources.GetObject("lblphone.Font"), System.Drawing.FontStyle), CType(resources.GetObject("lblphone.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("lblphone.Font"), Byte))
+        Me.lblphone.Font = CType(resources.GetObject("lblphone.Font"), System.Drawing.Font)
         Me.lblphone.ForeColor = System.Drawing.Color.Green
         Me.lblphone.Location = CType(resources.GetObject("lblphone.Location"), System.Drawing.Point)
         Me.lblphone.Margin = CType(resources.GetObject("lblphone.Margin"), System.Windows.Forms.Padding)
@@ -163,7 +163,7 @@ Partial Class frm_issuedcaptial
         Me.txtrefno.EnterColor = System.Drawing.Color.White
         Me.txtrefno.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtrefno.EnterForeColor = System.Drawing.Color.Black
-        Me.txtrefno.Font = New System.Drawing.Font(resources.GetString("txtrefno.Font"), CType(resources.GetObject("txtrefno.Font"), Single), CType(resources.GetObject("txtrefno.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtrefno.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtrefno.Font"), Byte))
+        Me.txtrefno.Font = CType(resources.GetObject("txtrefno.Font"), System.Drawing.Font)
         Me.txtrefno.ForeColor = System.Drawing.Color.Black
         Me.txtrefno.HelpString = ""
         Me.txtrefno.InputType = CType(resources.GetObject("txtrefno.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -193,7 +193,7 @@ Partial Class frm_issuedcaptial
         '
         'Label38
         '
-        Me.Label38.Font = New System.Drawing.Font(resources.GetString("Label38.Font"), CType(resources.GetObject("Label38.Font"), Single), CType(resources.GetObject("Label38.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label38.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label38.Font"), Byte))
+        Me.Label38.Font = CType(resources.GetObject("Label38.Font"), System.Drawing.Font)
         Me.Label38.Location = CType(resources.GetObject("Label38.Location"), System.Drawing.Point)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = CType(resources.GetObject("Label38.Size"), System.Drawing.Size)
@@ -210,7 +210,7 @@ Partial Class frm_issuedcaptial
         Me.txtcoraddr.EnterColor = System.Drawing.Color.White
         Me.txtcoraddr.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtcoraddr.EnterForeColor = System.Drawing.Color.Black
-        Me.txtcoraddr.Font = New System.Drawing.Font(resources.GetString("txtcoraddr.Font"), CType(resources.GetObject("txtcoraddr.Font"), Single), CType(resources.GetObject("txtcoraddr.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtcoraddr.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtcoraddr.Font"), Byte))
+        Me.txtcoraddr.Font = CType(resources.GetObject("txtcoraddr.Font"), System.Drawing.Font)
         Me.txtcoraddr.ForeColor = System.Drawing.Color.Black
         Me.txtcoraddr.HelpString = ""
         Me.txtcoraddr.InputType = CType(resources.GetObject("txtcoraddr.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -241,7 +241,7 @@ Partial Class frm_issuedcaptial
         'Label36
         '
         Me.Label36.AutoSize = CType(resources.GetObject("Label36.AutoSize"), Boolean)
-        Me.Label36.Font = New System.Drawing.Font(resources.GetString("Label36.Font"), CType(resources.GetObject("Label36.Font"), Single), CType(resources.GetObject("Label36.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label36.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label36.Font"), Byte))
+        Me.Label36.Font = CType(resources.GetObject("Label36.Font"), System.Drawing.Font)
         Me.Label36.Location = CType(resources.GetObject("Label36.Location"), System.Drawing.Point)
         Me.Label36.Name = "Label36"
         Me.Label36.Size = CType(resources.GetObject("Label36.Size"), System.Drawing.Size)
@@ -259,7 +259,7 @@ Partial Class frm_issuedcaptial
         Me.txtwithname.EnterColor = System.Drawing.Color.White
         Me.txtwithname.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtwithname.EnterForeColor = System.Drawing.Color.Black
-        Me.txtwithname.Font = New System.Drawing.Font(resources.GetString("txtwithname.Font"), CType(resources.GetObject("txtwithname.Font"), Single), CType(resources.GetObject("txtwithname.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtwithname.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtwithname.Font"), Byte))
+        Me.txtwithname.Font = CType(resources.GetObject("txtwithname.Font"), System.Drawing.Font)
         Me.txtwithname.ForeColor = System.Drawing.Color.Black
         Me.txtwithname.HelpString = ""
         Me.txtwithname.InputType = CType(resources.GetObject("txtwithname.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -290,7 +290,7 @@ Partial Class frm_issuedcaptial
         'Label32
         '
         Me.Label32.AutoSize = CType(resources.GetObject("Label32.AutoSize"), Boolean)
-        Me.Label32.Font = New System.Drawing.Font(resources.GetString("Label32.Font"), CType(resources.GetObject("Label32.Font"), Single), CType(resources.GetObject("Label32.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label32.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label32.Font"), Byte))
+        Me.Label32.Font = CType(resources.GetObject("Label32.Font"), System.Drawing.Font)
         Me.Label32.Location = CType(resources.GetObject("Label32.Location"), System.Drawing.Point)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = CType(resources.GetObject("Label32.Size"), System.Drawing.Size)
@@ -309,7 +309,7 @@ Partial Class frm_issuedcaptial
         Me.txtdecno.EnterColor = System.Drawing.Color.White
         Me.txtdecno.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtdecno.EnterForeColor = System.Drawing.Color.Black
-        Me.txtdecno.Font = New System.Drawing.Font(resources.GetString("txtdecno.Font"), CType(resources.GetObject("txtdecno.Font"), Single), CType(resources.GetObject("txtdecno.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtdecno.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtdecno.Font"), Byte))
+        Me.txtdecno.Font = CType(resources.GetObject("txtdecno.Font"), System.Drawing.Font)
         Me.txtdecno.ForeColor = System.Drawing.Color.Black
         Me.txtdecno.HelpString = ""
         Me.txtdecno.InputType = CType(resources.GetObject("txtdecno.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -348,7 +348,7 @@ Partial Class frm_issuedcaptial
         Me.txtwithid.EnterColor = System.Drawing.Color.White
         Me.txtwithid.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtwithid.EnterForeColor = System.Drawing.Color.Black
-        Me.txtwithid.Font = New System.Drawing.Font(resources.GetString("txtwithid.Font"), CType(resources.GetObject("txtwithid.Font"), Single), CType(resources.GetObject("txtwithid.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtwithid.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtwithid.Font"), Byte))
+        Me.txtwithid.Font = CType(resources.GetObject("txtwithid.Font"), System.Drawing.Font)
         Me.txtwithid.ForeColor = System.Drawing.Color.Black
         Me.txtwithid.HelpString = ""
         Me.txtwithid.InputType = CType(resources.GetObject("txtwithid.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -379,7 +379,7 @@ Partial Class frm_issuedcaptial
         'Label29
         '
         Me.Label29.AutoSize = CType(resources.GetObject("Label29.AutoSize"), Boolean)
-        Me.Label29.Font = New System.Drawing.Font(resources.GetString("Label29.Font"), CType(resources.GetObject("Label29.Font"), Single), CType(resources.GetObject("Label29.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label29.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label29.Font"), Byte))
+        Me.Label29.Font = CType(resources.GetObject("Label29.Font"), System.Drawing.Font)
         Me.Label29.Location = CType(resources.GetObject("Label29.Location"), System.Drawing.Point)
         Me.Label29.Name = "Label29"
         Me.Label29.Size = CType(resources.GetObject("Label29.Size"), System.Drawing.Size)
@@ -390,7 +390,7 @@ Partial Class frm_issuedcaptial
         'Label28
         '
         Me.Label28.AutoSize = CType(resources.GetObject("Label28.AutoSize"), Boolean)
-        Me.Label28.Font = New System.Drawing.Font(resources.GetString("Label28.Font"), CType(resources.GetObject("Label28.Font"), Single), CType(resources.GetObject("Label28.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label28.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label28.Font"), Byte))
+        Me.Label28.Font = CType(resources.GetObject("Label28.Font"), System.Drawing.Font)
         Me.Label28.Location = CType(resources.GetObject("Label28.Location"), System.Drawing.Point)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = CType(resources.GetObject("Label28.Size"), System.Drawing.Size)
@@ -418,7 +418,7 @@ Partial Class frm_issuedcaptial
         Me.dateauthor.EnterColor = System.Drawing.Color.White
         Me.dateauthor.EnterFocusColor = System.Drawing.Color.Lavender
         Me.dateauthor.EnterForeColor = System.Drawing.Color.Black
-        Me.dateauthor.Font = New System.Drawing.Font(resources.GetString("dateauthor.Font"), CType(resources.GetObject("dateauthor.Font"), Single), CType(resources.GetObject("dateauthor.Font"), System.Drawing.FontStyle), CType(resources.GetObject("dateauthor.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("dateauthor.Font"), Byte))
+        Me.dateauthor.Font = CType(resources.GetObject("dateauthor.Font"), System.Drawing.Font)
         Me.dateauthor.ForeColor = System.Drawing.Color.Black
         Me.dateauthor.HelpString = ""
         Me.dateauthor.InputType = CType(resources.GetObject("dateauthor.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -448,7 +448,7 @@ Partial Class frm_issuedcaptial
         'Label27
         '
         Me.Label27.AutoSize = CType(resources.GetObject("Label27.AutoSize"), Boolean)
-        Me.Label27.Font = New System.Drawing.Font(resources.GetString("Label27.Font"), CType(resources.GetObject("Label27.Font"), Single), CType(resources.GetObject("Label27.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label27.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label27.Font"), Byte))
+        Me.Label27.Font = CType(resources.GetObject("Label27.Font"), System.Drawing.Font)
         Me.Label27.Location = CType(resources.GetObject("Label27.Location"), System.Drawing.Point)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = CType(resources.GetObject("Label27.Size"), System.Drawing.Size)
@@ -457,7 +457,7 @@ Partial Class frm_issuedcaptial
         '
         'Label33
         '
-        Me.Label33.Font = New System.Drawing.Font(resources.GetString("Label33.Font"), CType(resources.GetObject("Label33.Font"), Single), CType(resources.GetObject("Label33.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label33.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label33.Font"), Byte))
+        Me.Label33.Font = CType(resources.GetObject("Label33.Font"), System.Drawing.Font)
         Me.Label33.Location = CType(resources.GetObject("Label33.Location"), System.Drawing.Point)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = CType(resources.GetObject("Label33.Size"), System.Drawing.Size)
@@ -501,7 +501,7 @@ Partial Class frm_issuedcaptial
         Me.txtfacno.EnterColor = System.Drawing.Color.White
         Me.txtfacno.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtfacno.EnterForeColor = System.Drawing.Color.Black
-        Me.txtfacno.Font = New System.Drawing.Font(resources.GetString("txtfacno.Font"), CType(resources.GetObject("txtfacno.Font"), Single), CType(resources.GetObject("txtfacno.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtfacno.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtfacno.Font"), Byte))
+        Me.txtfacno.Font = CType(resources.GetObject("txtfacno.Font"), System.Drawing.Font)
         Me.txtfacno.ForeColor = System.Drawing.Color.Black
         Me.txtfacno.HelpString = ""
         Me.txtfacno.InputType = CType(resources.GetObject("txtfacno.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -531,7 +531,7 @@ Partial Class frm_issuedcaptial
         'Label17
         '
         Me.Label17.AutoSize = CType(resources.GetObject("Label17.AutoSize"), Boolean)
-        Me.Label17.Font = New System.Drawing.Font(resources.GetString("Label17.Font"), CType(resources.GetObject("Label17.Font"), Single), CType(resources.GetObject("Label17.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label17.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label17.Font"), Byte))
+        Me.Label17.Font = CType(resources.GetObject("Label17.Font"), System.Drawing.Font)
         Me.Label17.Location = CType(resources.GetObject("Label17.Location"), System.Drawing.Point)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = CType(resources.GetObject("Label17.Size"), System.Drawing.Size)
@@ -541,7 +541,7 @@ Partial Class frm_issuedcaptial
         'Label30
         '
         Me.Label30.AutoSize = CType(resources.GetObject("Label30.AutoSize"), Boolean)
-        Me.Label30.Font = New System.Drawing.Font(resources.GetString("Label30.Font"), CType(resources.GetObject("Label30.Font"), Single), CType(resources.GetObject("Label30.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label30.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label30.Font"), Byte))
+        Me.Label30.Font = CType(resources.GetObject("Label30.Font"), System.Drawing.Font)
         Me.Label30.Location = CType(resources.GetObject("Label30.Location"), System.Drawing.Point)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = CType(resources.GetObject("Label30.Size"), System.Drawing.Size)
@@ -589,7 +589,7 @@ Partial Class frm_issuedcaptial
         Me.txtdeclaration.EnterColor = System.Drawing.Color.White
         Me.txtdeclaration.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtdeclaration.EnterForeColor = System.Drawing.Color.Black
-        Me.txtdeclaration.Font = New System.Drawing.Font(resources.GetString("txtdeclaration.Font"), CType(resources.GetObject("txtdeclaration.Font"), Single), CType(resources.GetObject("txtdeclaration.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtdeclaration.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtdeclaration.Font"), Byte))
+        Me.txtdeclaration.Font = CType(resources.GetObject("txtdeclaration.Font"), System.Drawing.Font)
         Me.txtdeclaration.ForeColor = System.Drawing.Color.Black
         Me.txtdeclaration.HelpString = ""
         Me.txtdeclaration.InputType = CType(resources.GetObject("txtdeclaration.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -626,7 +626,7 @@ Partial Class frm_issuedcaptial
         Me.txtnotes.EnterColor = System.Drawing.Color.White
         Me.txtnotes.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtnotes.EnterForeColor = System.Drawing.Color.Black
-        Me.txtnotes.Font = New System.Drawing.Font(resources.GetString("txtnotes.Font"), CType(resources.GetObject("txtnotes.Font"), Single), CType(resources.GetObject("txtnotes.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtnotes.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtnotes.Font"), Byte))
+        Me.txtnotes.Font = CType(resources.GetObject("txtnotes.Font"), System.Drawing.Font)
         Me.txtnotes.ForeColor = System.Drawing.Color.Black
         Me.txtnotes.HelpString = ""
         Me.txtnotes.InputType = CType(resources.GetObject("txtnotes.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -663,7 +663,7 @@ Partial Class frm_issuedcaptial
         Me.txtresolver.EnterColor = System.Drawing.Color.White
         Me.txtresolver.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtresolver.EnterForeColor = System.Drawing.Color.Black
-        Me.txtresolver.Font = New System.Drawing.Font(resources.GetString("txtresolver.Font"), CType(resources.GetObject("txtresolver.Font"), Single), CType(resources.GetObject("txtresolver.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtresolver.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtresolver.Font"), Byte))
+        Me.txtresolver.Font = CType(resources.GetObject("txtresolver.Font"), System.Drawing.Font)
         Me.txtresolver.ForeColor = System.Drawing.Color.Black
         Me.txtresolver.HelpString = ""
         Me.txtresolver.InputType = CType(resources.GetObject("txtresolver.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -700,7 +700,7 @@ Partial Class frm_issuedcaptial
         Me.txtassumptions.EnterColor = System.Drawing.Color.White
         Me.txtassumptions.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtassumptions.EnterForeColor = System.Drawing.Color.Black
-        Me.txtassumptions.Font = New System.Drawing.Font(resources.GetString("txtassumptions.Font"), CType(resources.GetObject("txtassumptions.Font"), Single), CType(resources.GetObject("txtassumptions.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtassumptions.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtassumptions.Font"), Byte))
+        Me.txtassumptions.Font = CType(resources.GetObject("txtassumptions.Font"), System.Drawing.Font)
         Me.txtassumptions.ForeColor = System.Drawing.Color.Black
         Me.txtassumptions.HelpString = ""
         Me.txtassumptions.InputType = CType(resources.GetObject("txtassumptions.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -737,7 +737,7 @@ Partial Class frm_issuedcaptial
         Me.txtcustodian.EnterColor = System.Drawing.Color.White
         Me.txtcustodian.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtcustodian.EnterForeColor = System.Drawing.Color.Black
-        Me.txtcustodian.Font = New System.Drawing.Font(resources.GetString("txtcustodian.Font"), CType(resources.GetObject("txtcustodian.Font"), Single), CType(resources.GetObject("txtcustodian.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtcustodian.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtcustodian.Font"), Byte))
+        Me.txtcustodian.Font = CType(resources.GetObject("txtcustodian.Font"), System.Drawing.Font)
         Me.txtcustodian.ForeColor = System.Drawing.Color.Black
         Me.txtcustodian.HelpString = ""
         Me.txtcustodian.InputType = CType(resources.GetObject("txtcustodian.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -775,7 +775,7 @@ Partial Class frm_issuedcaptial
         Me.txtcourtplace.EnterColor = System.Drawing.Color.White
         Me.txtcourtplace.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtcourtplace.EnterForeColor = System.Drawing.Color.Black
-        Me.txtcourtplace.Font = New System.Drawing.Font(resources.GetString("txtcourtplace.Font"), CType(resources.GetObject("txtcourtplace.Font"), Single), CType(resources.GetObject("txtcourtplace.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtcourtplace.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtcourtplace.Font"), Byte))
+        Me.txtcourtplace.Font = CType(resources.GetObject("txtcourtplace.Font"), System.Drawing.Font)
         Me.txtcourtplace.ForeColor = System.Drawing.Color.Black
         Me.txtcourtplace.HelpString = ""
         Me.txtcourtplace.InputType = CType(resources.GetObject("txtcourtplace.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -813,7 +813,7 @@ Partial Class frm_issuedcaptial
         Me.txtcourt.EnterColor = System.Drawing.Color.White
         Me.txtcourt.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtcourt.EnterForeColor = System.Drawing.Color.Black
-        Me.txtcourt.Font = New System.Drawing.Font(resources.GetString("txtcourt.Font"), CType(resources.GetObject("txtcourt.Font"), Single), CType(resources.GetObject("txtcourt.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtcourt.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtcourt.Font"), Byte))
+        Me.txtcourt.Font = CType(resources.GetObject("txtcourt.Font"), System.Drawing.Font)
         Me.txtcourt.ForeColor = System.Drawing.Color.Black
         Me.txtcourt.HelpString = ""
         Me.txtcourt.InputType = CType(resources.GetObject("txtcourt.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -850,7 +850,7 @@ Partial Class frm_issuedcaptial
         Me.txtfshownames.EnterColor = System.Drawing.Color.White
         Me.txtfshownames.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtfshownames.EnterForeColor = System.Drawing.Color.Black
-        Me.txtfshownames.Font = New System.Drawing.Font(resources.GetString("txtfshownames.Font"), CType(resources.GetObject("txtfshownames.Font"), Single), CType(resources.GetObject("txtfshownames.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtfshownames.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtfshownames.Font"), Byte))
+        Me.txtfshownames.Font = CType(resources.GetObject("txtfshownames.Font"), System.Drawing.Font)
         Me.txtfshownames.ForeColor = System.Drawing.Color.Black
         Me.txtfshownames.HelpString = ""
         Me.txtfshownames.InputType = CType(resources.GetObject("txtfshownames.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -887,7 +887,7 @@ Partial Class frm_issuedcaptial
         Me.txtfmangernames.EnterColor = System.Drawing.Color.White
         Me.txtfmangernames.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtfmangernames.EnterForeColor = System.Drawing.Color.Black
-        Me.txtfmangernames.Font = New System.Drawing.Font(resources.GetString("txtfmangernames.Font"), CType(resources.GetObject("txtfmangernames.Font"), Single), CType(resources.GetObject("txtfmangernames.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtfmangernames.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtfmangernames.Font"), Byte))
+        Me.txtfmangernames.Font = CType(resources.GetObject("txtfmangernames.Font"), System.Drawing.Font)
         Me.txtfmangernames.ForeColor = System.Drawing.Color.Black
         Me.txtfmangernames.HelpString = ""
         Me.txtfmangernames.InputType = CType(resources.GetObject("txtfmangernames.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -924,7 +924,7 @@ Partial Class frm_issuedcaptial
         Me.txtfadd.EnterColor = System.Drawing.Color.White
         Me.txtfadd.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtfadd.EnterForeColor = System.Drawing.Color.Black
-        Me.txtfadd.Font = New System.Drawing.Font(resources.GetString("txtfadd.Font"), CType(resources.GetObject("txtfadd.Font"), Single), CType(resources.GetObject("txtfadd.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtfadd.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtfadd.Font"), Byte))
+        Me.txtfadd.Font = CType(resources.GetObject("txtfadd.Font"), System.Drawing.Font)
         Me.txtfadd.ForeColor = System.Drawing.Color.Black
         Me.txtfadd.HelpString = ""
         Me.txtfadd.InputType = CType(resources.GetObject("txtfadd.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -961,7 +961,7 @@ Partial Class frm_issuedcaptial
         Me.txtfaccname.EnterColor = System.Drawing.Color.White
         Me.txtfaccname.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtfaccname.EnterForeColor = System.Drawing.Color.Black
-        Me.txtfaccname.Font = New System.Drawing.Font(resources.GetString("txtfaccname.Font"), CType(resources.GetObject("txtfaccname.Font"), Single), CType(resources.GetObject("txtfaccname.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtfaccname.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtfaccname.Font"), Byte))
+        Me.txtfaccname.Font = CType(resources.GetObject("txtfaccname.Font"), System.Drawing.Font)
         Me.txtfaccname.ForeColor = System.Drawing.Color.Black
         Me.txtfaccname.HelpString = ""
         Me.txtfaccname.InputType = CType(resources.GetObject("txtfaccname.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -998,7 +998,7 @@ Partial Class frm_issuedcaptial
         Me.txtaccinfo.EnterColor = System.Drawing.Color.White
         Me.txtaccinfo.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtaccinfo.EnterForeColor = System.Drawing.Color.Black
-        Me.txtaccinfo.Font = New System.Drawing.Font(resources.GetString("txtaccinfo.Font"), CType(resources.GetObject("txtaccinfo.Font"), Single), CType(resources.GetObject("txtaccinfo.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtaccinfo.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtaccinfo.Font"), Byte))
+        Me.txtaccinfo.Font = CType(resources.GetObject("txtaccinfo.Font"), System.Drawing.Font)
         Me.txtaccinfo.ForeColor = System.Drawing.Color.Black
         Me.txtaccinfo.HelpString = ""
         Me.txtaccinfo.InputType = CType(resources.GetObject("txtaccinfo.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -1035,7 +1035,7 @@ Partial Class frm_issuedcaptial
         Me.txtdeclaredby.EnterColor = System.Drawing.Color.White
         Me.txtdeclaredby.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtdeclaredby.EnterForeColor = System.Drawing.Color.Black
-        Me.txtdeclaredby.Font = New System.Drawing.Font(resources.GetString("txtdeclaredby.Font"), CType(resources.GetObject("txtdeclaredby.Font"), Single), CType(resources.GetObject("txtdeclaredby.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtdeclaredby.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtdeclaredby.Font"), Byte))
+        Me.txtdeclaredby.Font = CType(resources.GetObject("txtdeclaredby.Font"), System.Drawing.Font)
         Me.txtdeclaredby.ForeColor = System.Drawing.Color.Black
         Me.txtdeclaredby.HelpString = ""
         Me.txtdeclaredby.InputType = CType(resources.GetObject("txtdeclaredby.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -1072,7 +1072,7 @@ Partial Class frm_issuedcaptial
         Me.txtconfirmedby.EnterColor = System.Drawing.Color.White
         Me.txtconfirmedby.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtconfirmedby.EnterForeColor = System.Drawing.Color.Black
-        Me.txtconfirmedby.Font = New System.Drawing.Font(resources.GetString("txtconfirmedby.Font"), CType(resources.GetObject("txtconfirmedby.Font"), Single), CType(resources.GetObject("txtconfirmedby.Font"), System.Drawing.FontStyle), CType(resources.GetObject("txtconfirmedby.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("txtconfirmedby.Font"), Byte))
+        Me.txtconfirmedby.Font = CType(resources.GetObject("txtconfirmedby.Font"), System.Drawing.Font)
         Me.txtconfirmedby.ForeColor = System.Drawing.Color.Black
         Me.txtconfirmedby.HelpString = ""
         Me.txtconfirmedby.InputType = CType(resources.GetObject("txtconfirmedby.InputType"), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -1102,7 +1102,7 @@ Partial Class frm_issuedcaptial
         'Label14
         '
         Me.Label14.AutoSize = CType(resources.GetObject("Label14.AutoSize"), Boolean)
-        Me.Label14.Font = New System.Drawing.Font(resources.GetString("Label14.Font"), CType(resources.GetObject("Label14.Font"), Single), CType(resources.GetObject("Label14.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label14.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label14.Font"), Byte))
+        Me.Label14.Font = CType(resources.GetObject("Label14.Font"), System.Drawing.Font)
         Me.Label14.Location = CType(resources.GetObject("Label14.Location"), System.Drawing.Point)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = CType(resources.GetObject("Label14.Size"), System.Drawing.Size)
@@ -1111,7 +1111,7 @@ Partial Class frm_issuedcaptial
         '
         'Label16
         '
-        Me.Label16.Font = New System.Drawing.Font(resources.GetString("Label16.Font"), CType(resources.GetObject("Label16.Font"), Single), CType(resources.GetObject("Label16.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label16.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label16.Font"), Byte))
+        Me.Label16.Font = CType(resources.GetObject("Label16.Font"), System.Drawing.Font)
         Me.Label16.Location = CType(resources.GetObject("Label16.Location"), System.Drawing.Point)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = CType(resources.GetObject("Label16.Size"), System.Drawing.Size)
@@ -1120,7 +1120,7 @@ Partial Class frm_issuedcaptial
         '
         'Label18
         '
-        Me.Label18.Font = New System.Drawing.Font(resources.GetString("Label18.Font"), CType(resources.GetObject("Label18.Font"), Single), CType(resources.GetObject("Label18.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label18.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label18.Font"), Byte))
+        Me.Label18.Font = CType(resources.GetObject("Label18.Font"), System.Drawing.Font)
         Me.Label18.Location = CType(resources.GetObject("Label18.Location"), System.Drawing.Point)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = CType(resources.GetObject("Label18.Size"), System.Drawing.Size)
@@ -1129,7 +1129,7 @@ Partial Class frm_issuedcaptial
         '
         'Label19
         '
-        Me.Label19.Font = New System.Drawing.Font(resources.GetString("Label19.Font"), CType(resources.GetObject("Label19.Font"), Single), CType(resources.GetObject("Label19.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label19.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label19.Font"), Byte))
+        Me.Label19.Font = CType(resources.GetObject("Label19.Font"), System.Drawing.Font)
         Me.Label19.Location = CType(resources.GetObject("Label19.Location"), System.Drawing.Point)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = CType(resources.GetObject("Label19.Size"), System.Drawing.Size)
@@ -1138,7 +1138,7 @@ Partial Class frm_issuedcaptial
         '
         'Label20
         '
-        Me.Label20.Font = New System.Drawing.Font(resources.GetString("Label20.Font"), CType(resources.GetObject("Label20.Font"), Single), CType(resources.GetObject("Label20.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label20.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label20.Font"), Byte))
+        Me.Label20.Font = CType(resources.GetObject("Label20.Font"), System.Drawing.Font)
         Me.Label20.Location = CType(resources.GetObject("Label20.Location"), System.Drawing.Point)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = CType(resources.GetObject("Label20.Size"), System.Drawing.Size)
@@ -1147,7 +1147,7 @@ Partial Class frm_issuedcaptial
         '
         'Label21
         '
-        Me.Label21.Font = New System.Drawing.Font(resources.GetString("Label21.Font"), CType(resources.GetObject("Label21.Font"), Single), CType(resources.GetObject("Label21.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label21.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label21.Font"), Byte))
+        Me.Label21.Font = CType(resources.GetObject("Label21.Font"), System.Drawing.Font)
         Me.Label21.Location = CType(resources.GetObject("Label21.Location"), System.Drawing.Point)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = CType(resources.GetObject("Label21.Size"), System.Drawing.Size)
@@ -1157,7 +1157,7 @@ Partial Class frm_issuedcaptial
         'Label22
         '
         Me.Label22.AutoSize = CType(resources.GetObject("Label22.AutoSize"), Boolean)
-        Me.Label22.Font = New System.Drawing.Font(resources.GetString("Label22.Font"), CType(resources.GetObject("Label22.Font"), Single), CType(resources.GetObject("Label22.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label22.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label22.Font"), Byte))
+        Me.Label22.Font = CType(resources.GetObject("Label22.Font"), System.Drawing.Font)
         Me.Label22.Location = CType(resources.GetObject("Label22.Location"), System.Drawing.Point)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = CType(resources.GetObject("Label22.Size"), System.Drawing.Size)
@@ -1167,7 +1167,7 @@ Partial Class frm_issuedcaptial
         'Label23
         '
         Me.Label23.AutoSize = CType(resources.GetObject("Label23.AutoSize"), Boolean)
-        Me.Label23.Font = New System.Drawing.Font(resources.GetString("Label23.Font"), CType(resources.GetObject("Label23.Font"), Single), CType(resources.GetObject("Label23.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label23.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label23.Font"), Byte))
+        Me.Label23.Font = CType(resources.GetObject("Label23.Font"), System.Drawing.Font)
         Me.Label23.Location = CType(resources.GetObject("Label23.Location"), System.Drawing.Point)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = CType(resources.GetObject("Label23.Size"), System.Drawing.Size)
@@ -1177,7 +1177,7 @@ Partial Class frm_issuedcaptial
         'Label24
         '
         Me.Label24.AutoSize = CType(resources.GetObject("Label24.AutoSize"), Boolean)
-        Me.Label24.Font = New System.Drawing.Font(resources.GetString("Label24.Font"), CType(resources.GetObject("Label24.Font"), Single), CType(resources.GetObject("Label24.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label24.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label24.Font"), Byte))
+        Me.Label24.Font = CType(resources.GetObject("Label24.Font"), System.Drawing.Font)
         Me.Label24.Location = CType(resources.GetObject("Label24.Location"), System.Drawing.Point)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = CType(resources.GetObject("Label24.Size"), System.Drawing.Size)
@@ -1222,7 +1222,7 @@ Partial Class frm_issuedcaptial
         'Label37
         '
         Me.Label37.AutoSize = CType(resources.GetObject("Label37.AutoSize"), Boolean)
-        Me.Label37.Font = New System.Drawing.Font(resources.GetString("Label37.Font"), CType(resources.GetObject("Label37.Font"), Single), CType(resources.GetObject("Label37.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label37.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label37.Font"), Byte))
+        Me.Label37.Font = CType(resources.GetObject("Label37.Font"), System.Drawing.Font)
         Me.Label37.ForeColor = System.Drawing.Color.Maroon
         Me.Label37.Location = CType(resources.GetObject("Label37.Location"), System.Drawing.Point)
         Me.Label37.Name = "Label37"
@@ -1234,7 +1234,7 @@ Partial Class frm_issuedcaptial
         'Label1
         '
         Me.Label1.AutoSize = CType(resources.GetObject("Label1.AutoSize"), Boolean)
-        Me.Label1.Font = New System.Drawing.Font(resources.GetString("Label1.Font"), CType(resources.GetObject("Label1.Font"), Single), CType(resources.GetObject("Label1.Font"), System.Drawing.FontStyle), CType(resources.GetObject("Label1.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("Label1.Font"), Byte))
+        Me.Label1.Font = CType(resources.GetObject("Label1.Font"), System.Drawing.Font)
         Me.Label1.ForeColor = System.Drawing.Color.Maroon
         Me.Label1.Location = CType(resources.GetObject("Label1.Location"), System.Drawing.Point)
         Me.Label1.Name = "Label1"
@@ -1246,7 +1246,7 @@ Partial Class frm_issuedcaptial
         'cmdnew
         '
         Me.cmdnew.BackColor = System.Drawing.Color.Transparent
-        Me.cmdnew.Font = New System.Drawing.Font(resources.GetString("cmdnew.Font"), CType(resources.GetObject("cmdnew.Font"), Single), CType(resources.GetObject("cmdnew.Font"), System.Drawing.FontStyle), CType(resources.GetObject("cmdnew.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("cmdnew.Font"), Byte))
+        Me.cmdnew.Font = CType(resources.GetObject("cmdnew.Font"), System.Drawing.Font)
         Me.cmdnew.Image = Global.NORROTIA.My.Resources.Resources.NewDoc
         Me.cmdnew.ImageAlign = CType(resources.GetObject("cmdnew.ImageAlign"), System.Drawing.ContentAlignment)
         Me.cmdnew.Location = CType(resources.GetObject("cmdnew.Location"), System.Drawing.Point)
@@ -1306,7 +1306,7 @@ Partial Class frm_issuedcaptial
         'cmdRemove
         '
         Me.cmdRemove.BackColor = System.Drawing.Color.Transparent
-        Me.cmdRemove.Font = New System.Drawing.Font(resources.GetString("cmdRemove.Font"), CType(resources.GetObject("cmdRemove.Font"), Single), CType(resources.GetObject("cmdRemove.Font"), System.Drawing.FontStyle), CType(resources.GetObject("cmdRemove.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("cmdRemove.Font"), Byte))
+        Me.cmdRemove.Font = CType(resources.GetObject("cmdRemove.Font"), System.Drawing.Font)
         Me.cmdRemove.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.cmdRemove.ImageAlign = CType(resources.GetObject("cmdRemove.ImageAlign"), System.Drawing.ContentAlignment)
         Me.cmdRemove.Location = CType(resources.GetObject("cmdRemove.Location"), System.Drawing.Point)
@@ -1319,7 +1319,7 @@ Partial Class frm_issuedcaptial
         'cmdsave
         '
         Me.cmdsave.BackColor = System.Drawing.Color.Transparent
-        Me.cmdsave.Font = New System.Drawing.Font(resources.GetString("cmdsave.Font"), CType(resources.GetObject("cmdsave.Font"), Single), CType(resources.GetObject("cmdsave.Font"), System.Drawing.FontStyle), CType(resources.GetObject("cmdsave.Font"), System.Drawing.GraphicsUnit), CType(resources.GetObject("cmdsave.Font"), Byte))
+        Me.cmdsave.Font = CType(resources.GetObject("cmdsave.Font"), System.Drawing.Font)
         Me.cmdsave.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.cmdsave.ImageAlign = CType(resources.GetObject("cmdsave.ImageAlign"), System.Drawing.ContentAlignment)
         Me.cmdsave.Location = CType(resources.GetObject("cmdsave.Location"), System.Drawing.Point)
