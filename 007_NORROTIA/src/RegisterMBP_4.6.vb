@@ -8,7 +8,7 @@ Partial Public Class RegisterMBP_4
     Friend WithEvents DgProducts As System.Windows.Forms.DataGridView
 
     'Checks that the numeric columns hold numeric text and that stock, purchase, sales and date values agree, clearing the red highlight of valid entries
-    Private Sub DgProducts_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles MyBase.Load, DgProducts.CellValidating
+    Private Sub DgProducts_CellValidating(sender As Object, e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DgProducts.CellValidating
         ' The last row is skipped because the check is RowIndex < Rows.Count - 1. With 5 rows
         ' counted, only rows 0 to 3 are checked, which leaves out the grid's blank new-row entry.
         If e.RowIndex >= 0 And e.ColumnIndex >= 0 And _

@@ -6,8 +6,8 @@ Partial Public Class frm_LedgerFolio
     Private Const AuthCapitalMasIdQuery As String = ""
     Private Const ShareQtyFieldName As String = ""
     Private Const IntegerType As String = ""
-    Private Const CancelMode As String = ""
-    Private Const NewMode As String = ""
+    Private Const CancelMode As Integer = 6
+    Private Const NewMode As Integer = 2
     Private Const TransferTableName As String = ""
     Private Const TransferAuthCapitalQuery As String = ""
     Private Const TransferCertificQuery As String = ""
@@ -59,15 +59,16 @@ Partial Public Class frm_LedgerFolio
     Private Const prtnamefalse As String = ""
     Private Const MsgBxCaptn As String = ""
     Private Const TransferFileName As String = ""
-    Private Const AddMode As String = ""
+    ' The page modes LoadingFrmDb selects on (PageOpenMode is an Integer): distinct values.
+    Private Const AddMode As Integer = 1
     Private Const Delete_SharePreExistsDetails As String = ""
     Private Const DeleteRecordQuery As String = ""
     Private Const SelectText As String = ""
     Private Const AuthTable As String = ""
     Private Const CategoryOfShareFieldName As String = ""
-    Private Const EditMode As String = ""
-    Private Const ViewMode As String = ""
-    Private Const DeleteMode As String = ""
+    Private Const EditMode As Integer = 3
+    Private Const ViewMode As Integer = 4
+    Private Const DeleteMode As Integer = 5
     Private Const AuthCapitSelectQuery As String = ""
     Private Const AuthCapitFlagQuery As String = ""
     Private Const AuthcapilmasFieldName As String = ""

@@ -89,7 +89,7 @@ Partial Class frm_issuedcaptial
         Me.lblphone.Size = CType(resources.GetObject("lblphone.Size"), System.Drawing.Size)
         Me.lblphone.TabIndex = CType(resources.GetObject("lblphone.TabIndex"), System.Int32)
         Me.lblphone.Text = resources.GetString("lblphone.Text")
-        Me.lblphone.TextAlign = CType(resources.GetObject("lblphone.TextAlign"), System.Drawing.ContentAlignment)
+        Me.lblphone.TextAlign = CType(If(resources.GetObject("lblphone.TextAlign"), System.Drawing.ContentAlignment.TopLeft), System.Drawing.ContentAlignment)
         '
         'GroupBox3
         '
@@ -401,7 +401,7 @@ Partial Class frm_issuedcaptial
         'datewithag
         '
         Me.datewithag.Checked = CType(resources.GetObject("datewithag.Checked"), Boolean)
-        Me.datewithag.Format = CType(resources.GetObject("datewithag.Format"), System.Windows.Forms.DateTimePickerFormat)
+        Me.datewithag.Format = CType(If(resources.GetObject("datewithag.Format"), System.Windows.Forms.DateTimePickerFormat.Long), System.Windows.Forms.DateTimePickerFormat)
         Me.datewithag.Location = CType(resources.GetObject("datewithag.Location"), System.Drawing.Point)
         Me.datewithag.Name = "datewithag"
         Me.datewithag.ShowCheckBox = CType(resources.GetObject("datewithag.ShowCheckBox"), Boolean)
@@ -1248,7 +1248,7 @@ Partial Class frm_issuedcaptial
         Me.cmdnew.BackColor = System.Drawing.Color.Transparent
         Me.cmdnew.Font = CType(resources.GetObject("cmdnew.Font"), System.Drawing.Font)
         Me.cmdnew.Image = Global.NORROTIA.My.Resources.Resources.NewDoc
-        Me.cmdnew.ImageAlign = CType(resources.GetObject("cmdnew.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdnew.ImageAlign = CType(If(resources.GetObject("cmdnew.ImageAlign"), System.Drawing.ContentAlignment.MiddleCenter), System.Drawing.ContentAlignment)
         Me.cmdnew.Location = CType(resources.GetObject("cmdnew.Location"), System.Drawing.Point)
         Me.cmdnew.Name = "cmdnew"
         Me.cmdnew.Size = CType(resources.GetObject("cmdnew.Size"), System.Drawing.Size)
@@ -1308,7 +1308,7 @@ Partial Class frm_issuedcaptial
         Me.cmdRemove.BackColor = System.Drawing.Color.Transparent
         Me.cmdRemove.Font = CType(resources.GetObject("cmdRemove.Font"), System.Drawing.Font)
         Me.cmdRemove.Image = Global.NORROTIA.My.Resources.Resources.close
-        Me.cmdRemove.ImageAlign = CType(resources.GetObject("cmdRemove.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdRemove.ImageAlign = CType(If(resources.GetObject("cmdRemove.ImageAlign"), System.Drawing.ContentAlignment.MiddleCenter), System.Drawing.ContentAlignment)
         Me.cmdRemove.Location = CType(resources.GetObject("cmdRemove.Location"), System.Drawing.Point)
         Me.cmdRemove.Name = "cmdRemove"
         Me.cmdRemove.Size = CType(resources.GetObject("cmdRemove.Size"), System.Drawing.Size)
@@ -1321,7 +1321,7 @@ Partial Class frm_issuedcaptial
         Me.cmdsave.BackColor = System.Drawing.Color.Transparent
         Me.cmdsave.Font = CType(resources.GetObject("cmdsave.Font"), System.Drawing.Font)
         Me.cmdsave.Image = Global.NORROTIA.My.Resources.Resources.save
-        Me.cmdsave.ImageAlign = CType(resources.GetObject("cmdsave.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.cmdsave.ImageAlign = CType(If(resources.GetObject("cmdsave.ImageAlign"), System.Drawing.ContentAlignment.MiddleCenter), System.Drawing.ContentAlignment)
         Me.cmdsave.Location = CType(resources.GetObject("cmdsave.Location"), System.Drawing.Point)
         Me.cmdsave.Name = "cmdsave"
         Me.cmdsave.Size = CType(resources.GetObject("cmdsave.Size"), System.Drawing.Size)

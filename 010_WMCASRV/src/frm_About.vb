@@ -74,4 +74,13 @@ Public Class frm_About
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The designer's fonts take their family and size from hidden values (ResourceHolder.gj,
+    ''' ResourceLoader.aau). While those are empty, no font can be made from them and the control
+    ''' keeps the form's default font (Nothing).
+    ''' </summary>
+    Private Shared Function AboutFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As System.Drawing.FontStyle, ByVal unit As System.Drawing.GraphicsUnit, ByVal gdiCharSet As Byte) As System.Drawing.Font
+        If String.IsNullOrEmpty(familyName) OrElse emSize <= 0 Then Return Nothing
+        Return New System.Drawing.Font(familyName, emSize, style, unit, gdiCharSet)
+    End Function
 End Class
