@@ -156,6 +156,9 @@ Public Class frm_LedgerFolio
     ''' </summary>
     Private Sub frm_LedgerFolio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
+        ' The header style has no font of its own; Mono's grid paints headers only with the
+        ' style's font, where .NET falls back to the grid's.
+        If grd_LedgerFolio.ColumnHeadersDefaultCellStyle.Font Is Nothing Then grd_LedgerFolio.ColumnHeadersDefaultCellStyle.Font = grd_LedgerFolio.Font
     End Sub
     ''' <summary>
     ''' Loads the authorised-capital rows into dsShareAllot; FillCmbCtegory, GenerateLedgerFolio and

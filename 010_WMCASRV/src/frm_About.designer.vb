@@ -142,7 +142,7 @@ Partial Class frm_About
         Me.WebsiteButton.BackColor = System.Drawing.Color.Transparent
         Me.WebsiteButton.Font = AboutFont(ResourceHolder.gj(274), ResourceLoader.aau(216), CType(ResourceLoader.dx(220), System.Drawing.FontStyle), CType(ResourceLoader.dx(224), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(228)))
         Me.WebsiteButton.Image = Resources2.Import
-        Me.WebsiteButton.ImageAlign = CType(ResourceLoader.dx(232), System.Drawing.ContentAlignment)
+        Me.WebsiteButton.ImageAlign = AboutAlignment(ResourceLoader.dx(232), System.Drawing.ContentAlignment.MiddleCenter)
         Me.WebsiteButton.Location = New System.Drawing.Point(ResourceLoader.dx(236), ResourceLoader.dx(240))
         Me.WebsiteButton.Name = ResourceHolder.gj(315)
         Me.WebsiteButton.Size = New System.Drawing.Size(ResourceLoader.dx(244), ResourceLoader.dx(248))
@@ -177,7 +177,7 @@ Partial Class frm_About
         'CloseButton
         '
         Me.CloseButton.Image = Resources2.close
-        Me.CloseButton.ImageAlign = CType(ResourceLoader.dx(320), System.Drawing.ContentAlignment)
+        Me.CloseButton.ImageAlign = AboutAlignment(ResourceLoader.dx(320), System.Drawing.ContentAlignment.MiddleCenter)
         Me.CloseButton.Location = New System.Drawing.Point(ResourceLoader.dx(324), ResourceLoader.dx(328))
         Me.CloseButton.Name = ResourceHolder.gj(398)
         Me.CloseButton.Size = New System.Drawing.Size(ResourceLoader.dx(332), ResourceLoader.dx(336))
@@ -198,7 +198,7 @@ Partial Class frm_About
         Me.EmailLinkLabel.TabIndex = ResourceLoader.dx(384)
         Me.EmailLinkLabel.TabStop = ResourceLoader.dx(388) <> 0
         Me.EmailLinkLabel.Text = resources.GetString(ResourceHolder.gj(451))
-        Me.EmailLinkLabel.TextAlign = CType(ResourceLoader.dx(392), System.Drawing.ContentAlignment)
+        Me.EmailLinkLabel.TextAlign = AboutAlignment(ResourceLoader.dx(392), System.Drawing.ContentAlignment.TopLeft)
         Me.EmailLinkLabel.VisitedLinkColor = System.Drawing.Color.Blue
         '
         'Label12
@@ -425,7 +425,7 @@ Partial Class frm_About
         Me.ActivationLabel.Size = New System.Drawing.Size(ResourceLoader.dx(1156), ResourceLoader.dx(1160))
         Me.ActivationLabel.TabIndex = ResourceLoader.dx(1164)
         Me.ActivationLabel.Text = ResourceHolder.gj(1795)
-        Me.ActivationLabel.TextAlign = CType(ResourceLoader.dx(1168), System.Drawing.ContentAlignment)
+        Me.ActivationLabel.TextAlign = AboutAlignment(ResourceLoader.dx(1168), System.Drawing.ContentAlignment.TopLeft)
         '
         'ActivationDateLabel
         '
@@ -437,7 +437,7 @@ Partial Class frm_About
         Me.ActivationDateLabel.Size = New System.Drawing.Size(ResourceLoader.dx(1200), ResourceLoader.dx(1204))
         Me.ActivationDateLabel.TabIndex = ResourceLoader.dx(1208)
         Me.ActivationDateLabel.Text = ResourceHolder.gj(1869)
-        Me.ActivationDateLabel.TextAlign = CType(ResourceLoader.dx(1212), System.Drawing.ContentAlignment)
+        Me.ActivationDateLabel.TextAlign = AboutAlignment(ResourceLoader.dx(1212), System.Drawing.ContentAlignment.TopLeft)
         '
         'lbl_Ver
         '
@@ -449,7 +449,7 @@ Partial Class frm_About
         Me.lbl_Ver.Size = New System.Drawing.Size(ResourceLoader.dx(1244), ResourceLoader.dx(1248))
         Me.lbl_Ver.TabIndex = ResourceLoader.dx(1252)
         Me.lbl_Ver.Text = ResourceHolder.gj(1869)
-        Me.lbl_Ver.TextAlign = CType(ResourceLoader.dx(1256), System.Drawing.ContentAlignment)
+        Me.lbl_Ver.TextAlign = AboutAlignment(ResourceLoader.dx(1256), System.Drawing.ContentAlignment.TopLeft)
         '
         'frm_About
         '

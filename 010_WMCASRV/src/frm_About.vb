@@ -83,4 +83,13 @@ Public Class frm_About
         If String.IsNullOrEmpty(familyName) OrElse emSize <= 0 Then Return Nothing
         Return New System.Drawing.Font(familyName, emSize, style, unit, gdiCharSet)
     End Function
+
+    ''' <summary>
+    ''' An alignment the designer takes from a hidden value (ResourceLoader.dx) is 0 while that is
+    ''' empty, which no ContentAlignment holds: the control then keeps its default alignment.
+    ''' </summary>
+    Private Shared Function AboutAlignment(ByVal value As Integer, ByVal defaultAlignment As System.Drawing.ContentAlignment) As System.Drawing.ContentAlignment
+        If value = 0 Then Return defaultAlignment
+        Return CType(value, System.Drawing.ContentAlignment)
+    End Function
 End Class
