@@ -48,7 +48,12 @@ Partial Class MdiMain
     Friend Const gblnNo As Integer = 0
     Friend gblnOnlyForSMCDemo As Boolean
     Friend Const gblnYes As Boolean = True
-    Friend Const gEntityNumber As String = ""
+    ' The entity the warnings and autofill checks are read for: the company worked on.
+    Friend ReadOnly Property gEntityNumber As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend GetassType As Object
     Friend GetBizsno As Object
     Friend Function GetCompCount() As String
@@ -85,9 +90,8 @@ Partial Class MdiMain
     End Sub
     Friend Sub phq()
     End Sub
-    Friend NotInheritable Class pmAuthorised
-        Public Const DropDownButtonPressed As String = ""
-    End Class
+    ' A split button the code reads and the designer lacks: created with the form, not placed on it.
+    Friend pmAuthorised As New System.Windows.Forms.ToolStripSplitButton
     Friend Sub PrintToCrystalReport()
     End Sub
     Friend ReadURL As Object

@@ -25,8 +25,9 @@ Partial Class Mdimain
     Friend Function CInt_RevStrCheck(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
+    ' The adoption toggle's "No"; DeploydetailsClass.Migracheck holds no value until a deployment sets one.
     Friend NotInheritable Class MigraDate
-        Public Shared No As Object
+        Public Const No As String = "No"
     End Class
     Friend Sub Openbalancesheetform(ParamArray args() As Object)
     End Sub

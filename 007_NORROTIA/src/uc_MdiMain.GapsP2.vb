@@ -3,6 +3,15 @@
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class uc_MdiMain
+    ' The screens the launchers keep while open (without these the names reach My.Forms).
+    Private frm_AuditorMaster As Frm_AuditorMaster
+    Private frm_CompanyMas As Frm_CompanyMas
+    Private frm_DetailedProfitLoss As frm_DetailedProfitLoss
+    Private frm_DirectorMas As Frm_DirectorMas
+    Private frm_FinancialParameters_23ACA As frm_FinancialParameters_23ACA
+    Private frm_FinancialTagging As frm_FinancialTagging
+    Private frm_ShareCapital As frm_ShareCapital
+    Private frmregdir As Frmregdir
     Private Const CompanyTypeCompany As String = ""
     Friend WithEvents ContextMenuStrip14 As New ContextMenuStrip
     Friend WithEvents ContextMenuStrip28 As New ContextMenuStrip
