@@ -157,8 +157,8 @@ Partial Public Class cls_ImportForm23AC
 
         ' Continues when a file was copied, and also when the picker was cancelled, in which case
         ' the existing scratch file is loaded. A False result, meaning the copy failed, goes to
-        ' the message at the end.
-        If ImportForm23AC() = True Then
+        ' the message at the end, as does a cancel with no scratch file yet.
+        If ImportForm23AC() = True AndAlso File.Exists(str_importFilePath) Then
 
 
             ' DoEvents lets the wait form paint before the synchronous XML load and database work
