@@ -105,9 +105,14 @@ Public Class ExecuteHttpRequest
         End Set
     End Property
 
+    ''' <summary>The portal address the code names, sent to the host the McaHost setting gives.</summary>
+    Private Shared Function OnMcaHost(ByVal url As String) As String
+        Dim u As New Uri(url)
+        Return My.Settings.McaHost.TrimEnd("/"c) & u.PathAndQuery
+    End Function
 
     Public Function GetResponse(ByVal URL As String, ByVal Method As String, ByVal KeepAlive As Boolean, ByVal Referer As String, ByVal PostData As String) As String
-        request = DirectCast(WebRequest.Create(URL), HttpWebRequest)
+        request = DirectCast(WebRequest.Create(OnMcaHost(URL)), HttpWebRequest)
         request.KeepAlive = KeepAlive
 
         ' Method, Referer, Accept, UserAgent and ContentType are set only when non-empty;
@@ -192,7 +197,7 @@ Public Class ExecuteHttpRequest
         Dim key As String
         Try
 
-            request = DirectCast(WebRequest.Create(imgUrl), HttpWebRequest)
+            request = DirectCast(WebRequest.Create(OnMcaHost(imgUrl)), HttpWebRequest)
             request.KeepAlive = True
             If Not String.IsNullOrEmpty(Method) Then
                 request.Method = Method

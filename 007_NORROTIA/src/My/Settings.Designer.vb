@@ -69,6 +69,16 @@ Namespace My
                 Return CType(Me("NORROTIA_WebHelpService_WebHelpService"),String)
             End Get
         End Property
+        
+        '''<summary>Scheme and host the MCA portal requests go to (this machine unless the config names another).</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1")>  _
+        Public ReadOnly Property McaHost() As String
+            Get
+                Return CType(Me("McaHost"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
