@@ -440,7 +440,8 @@ CREATE TABLE [BoardMaster] (
 
 CREATE TABLE [BoardMeeting] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [MeetingNo] INT DEFAULT 0
+  [MeetingNo] INT DEFAULT 0,
+  [CompanyCode] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [BoardMeeting_Action] (
