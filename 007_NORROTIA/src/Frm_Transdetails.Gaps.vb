@@ -76,7 +76,12 @@ Partial Class Frm_Transdetails
         Public Const CompanyName As String = ""
         Public Const LoginUser As String = ""
     End Class
-    Friend lngcmpcd As Object
+    ' Every BLL call passes lngcmpcd where the company id goes: the company worked on.
+    Friend ReadOnly Property lngcmpcd As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Friend NotInheritable Class Mykeys
         Public Const actual_rounding As String = ""
         Public Const and_memberid As String = ""

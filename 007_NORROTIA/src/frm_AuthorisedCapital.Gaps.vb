@@ -3,8 +3,13 @@
 Partial Class frm_AuthorisedCapital
     Private Sub AssignFormProperty(ByVal p1 As Object)
     End Sub
+    ' Every BLL call passes SourceReg where the company id goes: the company worked on.
     Friend NotInheritable Class FromSource
-        Public Shared SourceReg As Object
+        Public Shared ReadOnly Property SourceReg As Integer
+            Get
+                Return gCompanyID
+            End Get
+        End Property
     End Class
     Private Sub ResizeListViewColumns(ByVal p1 As Object)
     End Sub

@@ -51,7 +51,12 @@ Partial Class frm_ShareAllotment
     End Sub
     Private Sub clear_dtgrdCapitalDetails()
     End Sub
-    Private g_sConnstring As Object
+    ' Every BLL call passes g_sConnstring where the company id goes: the company worked on.
+    Private ReadOnly Property g_sConnstring As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Private Function getApplicantName(ByVal p1 As Object) As Object
         Return Nothing
     End Function

@@ -10,7 +10,12 @@ Partial Class frm_ShareApplicationMaster
     Friend Function GetValue(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend WF_FormName As Object
+    ' Every BLL call passes WF_FormName where the company id goes: the company worked on.
+    Friend ReadOnly Property WF_FormName As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Friend NotInheritable Class CommonOpr
         Public Shared Function ConvertToString(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)

@@ -144,7 +144,12 @@ Partial Class frm_SharePaymentDetail
     Friend Function GetSumTotalDueAmountByNextPaymentNoAndShareId(ByVal arg1 As Object, ByVal arg2 As Object) As Object
         Return Nothing
     End Function
-    Friend GlobalSchemaName As Object
+    ' Every BLL call passes GlobalSchemaName where the company id goes: the company worked on.
+    Friend ReadOnly Property GlobalSchemaName As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Friend WithEvents grdPayment_AdvanceTotal As New DataGridViewTextBoxColumn
     Friend WithEvents grdPayment_Amount As New DataGridViewTextBoxColumn
     Friend WithEvents grdPayment_DateDiff As New DataGridViewTextBoxColumn

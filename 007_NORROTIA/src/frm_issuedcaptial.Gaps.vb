@@ -81,7 +81,12 @@ Partial Class frm_issuedcaptial
         Return Nothing
     End Function
     Public GradientPanel1 As UIComponents.GradientPanel
-    Friend InfoRecordId As Object
+    ' Every BLL call passes InfoRecordId where the company id goes: the company worked on.
+    Friend ReadOnly Property InfoRecordId As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     ' Message boxes carry the program name as their title.
     Friend ReadOnly Property InfoValidationCaption As String
         Get
