@@ -301,7 +301,7 @@ Partial Public Class frm_ShareAllotment
     ''' record. Dates are written only when their picker is checked; otherwise the entity keeps the
     ''' value it already has.
     ''' </summary>
-    Private Sub Setboardmeetingdata() Handles MyBase.Load
+    Private Sub Setboardmeetingdata()
         qig.DataShareBoardMeeting.Id = 0
         qig.DataShareBoardMeeting.AuthcapialMasterId = qim
         qig.DataShareBoardMeeting.BoardMeetingNumber = __n01ba4719c80b6fe911b091a7.Text.Trim

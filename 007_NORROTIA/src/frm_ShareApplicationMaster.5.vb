@@ -397,7 +397,7 @@ Partial Public Class frm_ShareApplicationMaster
     End Sub
 
 
-    Private Sub ugridCorContact(ByVal e As System.Object, ByVal i As System.Windows.Forms.KeyEventArgs) Handles MyBase.Load, List1.KeyDown
+    Private Sub ugridCorContact(ByVal e As System.Object, ByVal i As System.Windows.Forms.KeyEventArgs) Handles List1.KeyDown
 
         ' Key code 13 is Enter; it loads the selected applicant like a double-click but does not
         ' call ShowShareApplicationList.
