@@ -310,7 +310,7 @@ Partial Public Class Frm_Transdetails
     ''' delegate. Invoke blocks the worker until that finishes, while BeginInvoke from the UI thread
     ''' queues it to run after the current handler returns.
     ''' </summary>
-    Private Sub t_2(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles MyBase.Load, bgwRefresh.DoWork
+    Private Sub t_2(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, bgwRefresh.DoWork
         If bgwRefresh.CancellationPending = False Then
             If Me.InvokeRequired Then
                 Me.Invoke(New crpt_str(AddressOf cb_dispitem_SelectedIndexChanged), sender, e)
