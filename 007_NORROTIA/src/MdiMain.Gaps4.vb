@@ -25,10 +25,14 @@ Partial Class MdiMain
         End Get
     End Property
     Friend NotInheritable Class Common_BoardMeetingConst
-        Public Const sharebMasterBmaster As String = ""
-        Public Const sharebmaster As String = ""
+        Public Const sharebMasterBmaster As Integer = 0
+        Public Const sharebmaster As Integer = 0
     End Class
-    Friend COYID As Object
+    Friend ReadOnly Property COYID As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Const csDisabled As Boolean = False
     Friend Const csEnabled As Boolean = True
     Friend csEnabledA As Object
@@ -101,7 +105,7 @@ Partial Class MdiMain
     Friend Const rstrCheckSubComp As String = ""
     Friend strBELocation As Object
     Friend Const strMaxServerPath As String = ""
-    Friend table_transfer As Object
+    Friend Const table_transfer As String = "Applicantmasterid"
     Friend Const tbldesigMaster As String = ""
     Friend Const tblFirmMaster As String = ""
     Friend Const Two As Integer = 2

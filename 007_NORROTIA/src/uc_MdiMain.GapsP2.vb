@@ -22,8 +22,8 @@ Partial Public Class uc_MdiMain
     Private Const TBL_FB_Form_ADT_1 As String = ""
     Private Const ADT1_TITLE As String = ""
     Private Const TBL_FB_Form18 As String = ""
-    Private Const DS_COMPANY_MAS_MODE As String = ""
-    Private Const DS_COMPANY_MAS_MODE_FALSE As String = ""
+    Private Const DS_COMPANY_MAS_MODE As Integer = WorkDirectChangeNon
+    Private Const DS_COMPANY_MAS_MODE_FALSE As Integer = WorkDirectChangeNon
     Private Const W2_ETRADE_INVESTER As String = ""
     Private Const W2_XBRLNET As String = ""
     Private Const W2_DANED_XBRL As String = ""
@@ -41,8 +41,8 @@ Partial Public Class uc_MdiMain
         Friend Const [DS_COMPANY_MAS_MODE] As String = ""
         Friend Const [DS_COMPANY_MAS_MODE_FALSE] As String = ""
         Friend Const [DS_FB_Form1A_Director] As String = ""
-        Friend Const [QS_ADD] As String = ""
-        Friend Const [QS_UPDATE] As String = ""
+        Friend Const [QS_ADD] As String = CommonConstants.AllotformNew
+        Friend Const [QS_UPDATE] As String = CommonConstants.AllotformUpdate
     End Class
     Private NotInheritable Class FB1DT
         Friend Const [Fld_CM_FINANCIAL_YEAR] As String = ""
@@ -59,14 +59,14 @@ Partial Public Class uc_MdiMain
     End Class
     Private NotInheritable Class General
         Friend Const [Financial_Year] As String = ""
-        Friend Const [G_DEFAULT] As String = ""
+        Friend Const [G_DEFAULT] As Integer = WorkDirectChangeNon
         Friend Const [G_FORMGNL2_TEMPLATE_FORM28] As String = ""
         Friend Const [G_FORMGNL3_TEMPLATE_FORM29] As String = ""
-        Friend Const [G_NOTEXIST] As String = ""
-        Friend Const [G_REGISTER_AOC] As String = ""
-        Friend Const [G_REGISTER_CHG] As String = ""
-        Friend Const [G_REGISTER_MBP] As String = ""
-        Friend Const [G_REGISTER_MBP_3] As String = ""
+        Friend Const [G_NOTEXIST] As Integer = WorkDirectChangeChk101
+        Friend Const [G_REGISTER_AOC] As Integer = 0
+        Friend Const [G_REGISTER_CHG] As Integer = 0
+        Friend Const [G_REGISTER_MBP] As Integer = 0
+        Friend Const [G_REGISTER_MBP_3] As Integer = 0
         Friend Const [M_QS_NEW] As String = ""
         Friend Const [SetFinancialPeriod] As String = ""
     End Class
@@ -84,9 +84,9 @@ Friend NotInheritable Class MiV
     Friend NotInheritable Class Var
         Friend Const [appName] As String = ""
         Friend Const [Company_Type_NRULE] As String = ""
-        Friend Const [BalanceYear] As String = ""
+        Friend Const [BalanceYear] As Integer = 0
         Friend Const [CompanyType] As String = ""
-        Friend Const [CompanyTypeDefECA4] As String = ""
+        Friend Const [CompanyTypeDefECA4] As Integer = 0
         Friend Const [CompanyTypeLLP] As String = ""
         Friend Const [FinancialYear] As String = ""
         Friend Const [Form17] As String = ""
@@ -97,8 +97,8 @@ Friend NotInheritable Class MiV
         Friend Const [FormECA4] As String = ""
         Friend Const [HasParameterDirectors] As String = ""
         Friend NotInheritable Class MenuOptions
-            Friend Const [Create] As String = ""
-            Friend Const [Update] As String = ""
+            Friend Const [Create] As Integer = 0
+            Friend Const [Update] As Integer = 1
         End Class
     End Class
 End Class
