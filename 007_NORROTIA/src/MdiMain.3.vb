@@ -2543,76 +2543,36 @@ Partial Class MdiMain
         Me.MdiMenuStrip.PerformLayout()
         ' The form's layout resumes without an immediate pass. The following PerformLayout applies
         ' the docking of the strip and the fill panel together once every property is set.
-        Me.DesignProfitandLossToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.DesignProfitandLossToolStripMenuItem)
+        Me.DesignProfitandLossToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnMgtComplaie = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnMgtComplaie)
-        Me.MnuitmNetWrth = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.MnuitmNetWrth)
+        Me.MnuitmNetWrth = New System.Windows.Forms.ToolStripMenuItem()
         Me.pmAuthPM = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDocking = New System.Windows.Forms.ToolStripMenuItem()
-        Me.gFinTo = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.gFinTo)
-        Me.gFinFrom = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.gFinFrom)
-        Me.DesignBalanceSheetToolStripMenuItem = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.DesignBalanceSheetToolStripMenuItem)
-        Me.vsd = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.vsd)
-        Me.vse = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.vse)
+        Me.DesignBalanceSheetToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.bkw_Schedule = New System.ComponentModel.BackgroundWorker()
-        Me.strFYTo = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.strFYTo)
-        Me.strFYFrom = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.strFYFrom)
-        Me.frmDeclaration_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frmDeclaration_Form)
-        Me.frmForm3_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frmForm3_Form)
-        Me.frm_LikeMindedPerson_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_LikeMindedPerson_Form)
-        Me.frm_SmallCompanyTypeForm2_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_SmallCompanyTypeForm2_Form)
-        Me.frm_LLPAuditor_form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_LLPAuditor_form)
-        Me.frm_OtherForm_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_OtherForm_Form)
-        Me.frm_balancesheet_form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_balancesheet_form)
-        Me.frm_BeneficialOwnerDR_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.frm_BeneficialOwnerDR_Form)
-        Me.FormAchievedetails_Form = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.FormAchievedetails_Form)
-        Me.FormAchieveDetailsNew = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.FormAchieveDetailsNew)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
-    Friend WithEvents DesignProfitandLossToolStripMenuItem As WebControl.WebTextBox
+    Friend WithEvents DesignProfitandLossToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnMgtComplaie As System.Windows.Forms.Button
-    Friend WithEvents MnuitmNetWrth As WebControl.WebTextBox
+    Friend WithEvents MnuitmNetWrth As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents pmAuthPM As System.Windows.Forms.ToolStripMenuItem
     Friend frm As System.Windows.Forms.DialogResult
     Friend WithEvents mnuDocking As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents gFinTo As WebControl.WebTextBox
-    Friend WithEvents gFinFrom As WebControl.WebTextBox
-    Friend WithEvents DesignBalanceSheetToolStripMenuItem As WebControl.WebTextBox
-    Friend WithEvents vsd As WebControl.WebTextBox
-    Friend WithEvents vse As WebControl.WebTextBox
+    Friend WithEvents DesignBalanceSheetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend vsd As System.Windows.Forms.Form
+    Friend vse As System.Windows.Forms.Form
     Friend WithEvents bkw_Schedule As System.ComponentModel.BackgroundWorker
-    Friend WithEvents strFYTo As WebControl.WebTextBox
-    Friend WithEvents strFYFrom As WebControl.WebTextBox
-    Friend WithEvents frmDeclaration_Form As WebControl.WebTextBox
-    Friend WithEvents frmForm3_Form As WebControl.WebTextBox
-    Friend WithEvents frm_LikeMindedPerson_Form As WebControl.WebTextBox
-    Friend WithEvents frm_SmallCompanyTypeForm2_Form As WebControl.WebTextBox
-    Friend WithEvents frm_LLPAuditor_form As WebControl.WebTextBox
-    Friend WithEvents frm_OtherForm_Form As WebControl.WebTextBox
-    Friend WithEvents frm_balancesheet_form As WebControl.WebTextBox
-    Friend WithEvents frm_BeneficialOwnerDR_Form As WebControl.WebTextBox
-    Friend WithEvents FormAchievedetails_Form As WebControl.WebTextBox
-    Friend WithEvents FormAchieveDetailsNew As WebControl.WebTextBox
+    Friend frmDeclaration_Form As System.Windows.Forms.Form
+    Friend frmForm3_Form As System.Windows.Forms.Form
+    Friend frm_LikeMindedPerson_Form As System.Windows.Forms.Form
+    Friend frm_SmallCompanyTypeForm2_Form As System.Windows.Forms.Form
+    Friend frm_LLPAuditor_form As System.Windows.Forms.Form
+    Friend frm_OtherForm_Form As System.Windows.Forms.Form
+    Friend frm_balancesheet_form As System.Windows.Forms.Form
+    Friend frm_BeneficialOwnerDR_Form As System.Windows.Forms.Form
+    Friend FormAchievedetails_Form As System.Windows.Forms.Form
+    Friend FormAchieveDetailsNew As System.Windows.Forms.Form
 End Class

@@ -64,6 +64,27 @@ Partial Class MdiMain
         Return ""
     End Function
     Friend Const gFinWiseNo As Integer = 0
+    ' The financial year worked on runs from 1 April of FinYear to 31 March of the next year.
+    Friend ReadOnly Property gFinFrom As Date
+        Get
+            Return New Date(Math.Max(FinYear, 1), 4, 1)
+        End Get
+    End Property
+    Friend ReadOnly Property gFinTo As Date
+        Get
+            Return gFinFrom.AddYears(1).AddDays(-1)
+        End Get
+    End Property
+    Friend ReadOnly Property strFYFrom As Date
+        Get
+            Return gFinFrom
+        End Get
+    End Property
+    Friend ReadOnly Property strFYTo As Date
+        Get
+            Return gFinTo
+        End Get
+    End Property
     Friend Sub Gform3B(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
     End Sub
     Friend gstrAppHelpFiles As Object
