@@ -13,7 +13,9 @@ Partial Class MdiMain
     Friend Function CheckForFinacialYearAvilable(ByVal arg1 As Object) As Boolean
         Return False
     End Function
+    ' Starts the update worker (bgw_DoWork): it downloads the server's version file and compares.
     Public Sub CheckForUpdate()
+        If Not __n988af319139bfea146ca2abd.IsBusy Then __n988af319139bfea146ca2abd.RunWorkerAsync()
     End Sub
     Public Function ChkValue(ByVal arg1 As Object) As Boolean
         Return False
