@@ -53,6 +53,20 @@ Namespace WebControl
         ''' <summary>When set, Left at the start and Right at the end of the text move the focus.</summary>
         Public Property OnLeftRightMoveFocus() As Boolean
 
+        ''' <summary>
+        ''' The selected item. The screens select their first item right after filling the list, also when
+        ''' the list stayed empty (no rows): an empty list then keeps nothing selected (-1).
+        ''' </summary>
+        Public Overrides Property SelectedIndex() As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(ByVal value As Integer)
+                If Items.Count = 0 Then value = -1
+                MyBase.SelectedIndex = value
+            End Set
+        End Property
+
         ''' <summary>The index of the first item whose paired value equals the value given (compared as text), or -1.</summary>
         Public Function FindItemData(ByVal value As Object) As Integer
             Dim s As String = Convert.ToString(value)

@@ -251,24 +251,24 @@ Namespace WebControl
             End Set
         End Property
 
-        ''' <summary>Largest value of numeric input; 0 (or a value not above Min) sets no limit.</summary>
-        Public Shadows Property Max() As Double
+        ''' <summary>Largest value of numeric input; 0, "" (as the designers set it) or a value not above Min sets no limit.</summary>
+        Public Shadows Property Max() As Object
             Get
                 Return m_Max
             End Get
-            Set(ByVal value As Double)
-                m_Max = value
+            Set(ByVal value As Object)
+                m_Max = If(value Is Nothing OrElse value.ToString.Trim.Length = 0, 0, CDbl(value))
                 ApplyBounds()
             End Set
         End Property
 
-        ''' <summary>Smallest value of numeric input; a minus sign can be typed only when it is below 0.</summary>
-        Public Shadows Property Min() As Double
+        ''' <summary>Smallest value of numeric input ("" is 0); a minus sign can be typed only when it is below 0.</summary>
+        Public Shadows Property Min() As Object
             Get
                 Return m_Min
             End Get
-            Set(ByVal value As Double)
-                m_Min = value
+            Set(ByVal value As Object)
+                m_Min = If(value Is Nothing OrElse value.ToString.Trim.Length = 0, 0, CDbl(value))
                 ApplyBounds()
             End Set
         End Property
