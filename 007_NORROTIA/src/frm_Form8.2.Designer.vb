@@ -590,6 +590,8 @@ Partial Class frm_Form8
         Me.Controls.Add(Me.txtDTPctNtdExciseCellNo)
         Me.dgDesign = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.dgDesign)
+        ' The grid's columns are not in the designer: the state and district loaders fill the combo column at the index the code hides (0 in its stand-in).
+        Me.dgDesign.Columns.Add(New System.Windows.Forms.DataGridViewComboBoxColumn())
         Me.GroupBox9 = New System.Windows.Forms.GroupBox()
         Me.Controls.Add(Me.GroupBox9)
         Me.lblPctNtdDivision = New System.Windows.Forms.Label()
@@ -1952,6 +1954,8 @@ Partial Class frm_Form8
         Me.Controls.Add(Me.PctNtdSummary)
         Me.chkApplicablePctNtd = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.chkApplicablePctNtd)
+        Me.PctNtdSummary.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.tab5_21, Me.tab5_26})
+        Me.TabControl1.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.TabPage1, Me.TabPage2, Me.TabPage3, Me.TabPage4, Me.TabPage5, Me.TabPage6, Me.TabPage7, Me.TabPage8})
         Me.txtPctNtdDTExciseCellNo = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtPctNtdDTExciseCellNo)
         Me.ddp_Change_Design = New WebControl.WebCombo()
