@@ -6,7 +6,12 @@ Partial Class frm_Form18_NewOrUpdate
         Public Const gc_strAppName As String = ""
     End Class
     Friend NotInheritable Class UserCenter
-        Public Const DealerCode As String = ""
+        ' The company whose rows are listed and deleted (GetData and DeleteRec take it as Compid).
+        Public Shared ReadOnly Property DealerCode As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
     End Class
     ' VB6.Format as the code calls it (Microsoft.VisualBasic.Compatibility's VB6 module): the value
     ' formatted with the pattern; an empty pattern gives the value's text.

@@ -3,6 +3,12 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_Form1A_NewOrUpdate
     Friend MDI_FormList As Object
+    ' What this list passes to Form1A_BLL.GetData as the company: the company worked on.
+    Private ReadOnly Property CurrentUserName As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend message_titel As Object
     ' A stored status as a number (empty gives 0).
     Friend Function CheckStatu(ByVal status As Object) As Double

@@ -10,7 +10,16 @@ Partial Class frm_Form23_NewOrUpdate
     Friend frm_menu23AC_xbrl As Object
     Friend NotInheritable Class GlobalVar
         Public Const ApplicationName As String = ""
-        Public Const BaseCompanyID As String = ""
-        Public Const GetUserID As String = ""
+        ' The company whose rows are listed and deleted, and the year GetData takes with it.
+        Public Shared ReadOnly Property BaseCompanyID As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
+        Public Shared ReadOnly Property GetUserID As Integer
+            Get
+                Return GlobalVariables.CurrentYear
+            End Get
+        End Property
     End Class
 End Class
