@@ -60,8 +60,17 @@ Partial Class MdiMain
             Return CLSCompny.c_CompId
         End Get
     End Property
-    Friend GetassType As Object
-    Friend GetBizsno As Object
+    ' The e-form launchers pass the company as GetassType and the financial year as GetBizsno.
+    Friend ReadOnly Property GetassType As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Friend ReadOnly Property GetBizsno As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
     Friend Function GetCompCount() As String
         Return ""
     End Function
