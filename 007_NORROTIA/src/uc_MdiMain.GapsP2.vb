@@ -87,7 +87,7 @@ Friend NotInheritable Class MiV
         Friend Const [BalanceYear] As Integer = 0
         Friend Const [CompanyType] As String = ""
         Friend Const [CompanyTypeDefECA4] As Integer = 0
-        Friend Const [CompanyTypeLLP] As String = ""
+        Friend Const [CompanyTypeLLP] As Boolean = False
         Friend Const [FinancialYear] As String = ""
         Friend Const [Form17] As String = ""
         Friend Const [Form2] As String = ""
