@@ -7,4 +7,9 @@ Partial Public Class Frm_AuditorMaster
             cmb.ItemData.Clear()
         End Sub
     End Class
+
+    ' The designer's controls are made here: no piece holds the constructor that calls InitializeComponent.
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 End Class
