@@ -1511,6 +1511,7 @@ Partial Class Frm_AuditorMaster
         Me.Controls.Add(Me.cbocountry)
         Me.btnEdit = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnEdit)
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip()
         Me.DeleteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ContextMenuStrip1.Items.Add(Me.DeleteToolStripMenuItem)
         Me.TextBox1 = New WebControl.WebTextBox()

@@ -55,7 +55,9 @@ Public Class Frm_Designationmas
         If bkw_loadData.IsBusy Then
             bkw_loadData.CancelAsync()
         End If
-        Me.Dispose(False)
+        ' Disposing a dialog inside its own FormClosing leaves ShowDialog waiting for ever under Mono;
+        ' a dialog is released by its caller.
+        If Not Me.Modal Then Me.Dispose(False)
     End Sub
 
     ''' <summary>
