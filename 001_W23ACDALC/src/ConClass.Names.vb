@@ -22,7 +22,7 @@ Partial Public Class ConClass
         Dim t As String = If(TableName Is Nothing, "", CStr(TableName)).Trim
         Dim lower As String = q.ToLowerInvariant
         If q = "" OrElse q = "*" Then Return "SELECT * FROM " & t
-        For Each verb As String In New String() {"select ", "select" & vbTab, "insert ", "update ", "delete ", "transform ", "("}
+        For Each verb As String In New String() {"select ", "select" & vbTab, "select*", "insert ", "update ", "delete ", "transform ", "("}
             If lower.StartsWith(verb) Then Return q
         Next
         If lower.StartsWith("where ") OrElse lower.StartsWith("order by ") Then Return "SELECT * FROM " & t & " " & q

@@ -2,7 +2,12 @@
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 Partial Public Class frm_DetailswrtCompanies
-    Private Const gRoc As String = ""
+    ' Passed where the BLL takes the company id.
+    Private ReadOnly Property gRoc As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const gCall_Source As String = ""
     ' The VB6-style helpers the form calls: a value or a default for a null, a whole number (0 for
     ' a null or a value that is no number) and a formatted value.

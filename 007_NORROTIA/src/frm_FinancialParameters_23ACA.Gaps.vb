@@ -2,16 +2,35 @@
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_FinancialParameters_23ACA
     Friend NotInheritable Class Common_BLL
-        Public Shared DBCompany As Object
+        ' Passed where the BLL takes the company id.
+        Public Shared ReadOnly Property DBCompany As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Public Shared MsgTitle As Object
         Public Shared W_VerBal As Object
-        Public Shared WorkingYear As Object
+        ' The financial year worked on.
+        Public Shared ReadOnly Property WorkingYear As Integer
+            Get
+                Return FinYear
+            End Get
+        End Property
         Public Shared Function IsValvarix(ParamArray args() As Object) As Object
             Return Nothing
         End Function
     End Class
-    Private cFinancialParameter As Object
-    Private cFinancialParameter_Memo As Object
+    ' The table FinancialParameter_BLL.GetData fills (FinancialParameters_DALC names it) and its
+    ' columns; it brings no memo table, so the memo lookups stay skipped.
+    Private NotInheritable Class cFinancialParameter
+        Friend Const Tablename As String = "Financial_Parameters"
+        Friend Const TagName As String = "TagName"
+        Friend Const ValueString As String = "Amount"
+        Friend Const ID As String = "ID"
+    End Class
+    Private NotInheritable Class cFinancialParameter_Memo
+        Friend Const Tablename As String = ""
+    End Class
 End Class
 ''' <summary>Message texts the screen names through NORROTIA.cLanguage.</summary>
 Friend NotInheritable Class cLanguage

@@ -130,7 +130,7 @@ Partial Public Class frm_ShareCapital
         ' GetData.
         shareCapitalBll = New ShareCapitaldetail_BLL
         ' The financial year comes from the shared utility at load time, not from sendoption.
-        dsShareCapital = shareCapitalBll.GetData(companyCode, formType, Brasatia.Web.WebUtil23AC.FinancialYear)
+        dsShareCapital = shareCapitalBll.GetData(Brasatia.Web.WebUtil23AC.FinancialYear, formType, companyCode)
         shareCapitalBll = Nothing
 
 

@@ -986,7 +986,8 @@ CREATE TABLE [EquityShareBreakup] (
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagN1] DOUBLE DEFAULT 0,
-  [FlagN2] DOUBLE DEFAULT 0
+  [FlagN2] DOUBLE DEFAULT 0,
+  [SupplementType] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [Errormessage_Tbl] (
@@ -1070,7 +1071,9 @@ CREATE TABLE [FinancialTag] (
   [FlagC1] TEXT COLLATE NOCASE,
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
-  [FrmType] TEXT COLLATE NOCASE
+  [FrmType] TEXT COLLATE NOCASE,
+  [FIN_TAG_LEVEL] INT DEFAULT 0,
+  [paperType] TEXT COLLATE NOCASE
 );
 
 CREATE TABLE [FootNotes] (
@@ -3405,7 +3408,8 @@ CREATE TABLE [ShareCapitalDetail] (
   [frmtype] TEXT COLLATE NOCASE,
   [Fyearid] INT DEFAULT 0,
   [IncrDecr] TEXT COLLATE NOCASE,
-  [formtype] TEXT COLLATE NOCASE
+  [formtype] TEXT COLLATE NOCASE,
+  [Fylastyr] INT DEFAULT 0
 );
 
 CREATE TABLE [ShareCaptlList_ShareAllotment] (
@@ -3500,7 +3504,10 @@ CREATE TABLE [SigningDate] (
 );
 
 CREATE TABLE [SpntReference] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
+  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [FYear] INT DEFAULT 0,
+  [SupplementType] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [StyleMaster] (
