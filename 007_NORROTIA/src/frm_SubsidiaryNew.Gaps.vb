@@ -4,19 +4,26 @@ Partial Class frm_SubsidiaryNew
     Private CheckNew As Object
     Private DeleteMSg As Object
     Private DeleteSuccessMsg As Object
+    ' The stored text, or "" for a null.
     Private Function ExtractString(ByVal p1 As Object) As Object
-        Return Nothing
+        Return NullToString(p1)
     End Function
-    Private FieldName_CIN As Object
-    Private FieldName_CompName As Object
+    ' The table SubsidiaryComp_DALC.FillData names and its columns.
+    Private Const FieldName_CIN As String = "CIN"
+    Private Const FieldName_CompName As String = "S_SName"
     Private Sub ResizeAllForms(ByVal p1 As Object)
     End Sub
     Private Sub ResizeListView(ByVal p1 As Object)
     End Sub
     Private SubsidiaryCoId As Object
-    Private dbTableNameSubsidiaryComp As Object
+    Private Const dbTableNameSubsidiaryComp As String = "SubsidiaryComp"
     Private dlr As System.Windows.Forms.DialogResult
-    Private fld_S_section As Object
+    Private Const fld_S_section As String = "S_Section"
     Private gblPRODUCT_NAME As Object
-    Private sqlConnectionString As Object
+    ' Passed where the BLL takes the company id.
+    Private ReadOnly Property sqlConnectionString As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
 End Class
