@@ -74,7 +74,8 @@ Partial Class MdiMain
     Friend Function GetCompCount() As String
         Return ""
     End Function
-    Friend Const gFinWiseNo As Integer = 0
+    ' Work is kept per financial year: the main window asks for the year when it loads (frmLoad).
+    Friend Const gFinWiseNo As Integer = 1
     ' The financial year worked on runs from 1 April of FinYear to 31 March of the next year.
     Friend ReadOnly Property gFinFrom As Date
         Get
@@ -142,8 +143,8 @@ Partial Class MdiMain
     Friend Const tblFirmMaster As String = ""
     Friend Const Two As Integer = 2
     Friend NotInheritable Class W23AC_CommonConst
-        Public Const TaggingLogtoXbrlPath As String = ""
-        Public Const TaggingPath As String = ""
+        Public Const TaggingLogtoXbrlPath As Integer = 2
+        Public Const TaggingPath As Integer = 1
         Public Const appformNew As String = ""
     End Class
     Friend Const wBizsno As String = ""
@@ -153,7 +154,7 @@ Partial Class MdiMain
                 Return CLSCompny.c_CompId
             End Get
         End Property
-        Public Const IsLoadRec_GL9_And_GL3 As String = ""
+        Public Const IsLoadRec_GL9_And_GL3 As Boolean = True
     End Class
     Friend Sub WriteLog(ByVal arg1 As Object)
     End Sub
