@@ -40,7 +40,16 @@ Namespace WebControlCS
             Return NullToValue(value, defaultValue)
         End Function
 
+        ''' <summary>The value, or the default when it is missing; a default that names a type ("String", "Double" ...) gives that type's empty value.</summary>
         Public Shared Function CheckNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
+            If TypeOf defaultValue Is String Then
+                Select Case CStr(defaultValue).Trim().ToLower()
+                    Case "string"
+                        Return NullToValue(value, "")
+                    Case "double", "integer", "int", "long", "decimal", "single", "number"
+                        Return NullToValue(value, 0)
+                End Select
+            End If
             Return NullToValue(value, defaultValue)
         End Function
 
