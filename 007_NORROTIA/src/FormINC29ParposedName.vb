@@ -106,7 +106,7 @@ Public Class FormINC29ParposedName
     ''' radio's Tag.
     ''' </summary>
     Private Sub Get_INC29Data(ByVal cntrl_nm As Windows.Forms.Label, ByVal RDN As Windows.Forms.RadioButton, ByVal RDY As Windows.Forms.RadioButton)
-        From_BLL.Data_FormINC.Id = CLng(CheckNull(RDN.Tag, "0"))
+        From_BLL.Data_FormINC.Id = CLng(Val(CheckNull(RDN.Tag, "0")))
         If RDN.Checked = True Then
             From_BLL.Data_FormINC.DataInput = 0
         ElseIf RDY.Checked = True Then
