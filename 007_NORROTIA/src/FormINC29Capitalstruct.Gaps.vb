@@ -56,7 +56,8 @@ Partial Class FormINC29Capitalstruct
     Friend NotInheritable Class NCSbmain
         Public Shared Action As Object
     End Class
-    Private TABLE_NAME As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private TABLE_NAME As String = ""
     Private TextBanyaknyaSahamDisetor As Object
     Private TextNominalSahamDisetor As Object
     Friend WithEvents WebTextBox12 As New WebControl.WebTextBox

@@ -77,7 +77,8 @@ Partial Class FormINC29Nomnation
     End Function
     Private Sub SendLabelValue(ByVal p1 As Object, ByVal p2 As Object, Optional ByVal p3 As Object = Nothing, Optional ByVal p4 As Object = Nothing)
     End Sub
-    Private TABEL_DATA As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private TABEL_DATA As String = ""
     Private TABEL_FIELD_AMRUL As Object
     Private TABEL_FIELD_DATAINPUT As Object
     Private TABEL_FIELD_TAGVALUE As Object

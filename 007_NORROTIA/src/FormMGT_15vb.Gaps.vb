@@ -1,11 +1,13 @@
 ' Members that the pieces of FormMGT_15vb use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class FormMGT_15vb
-    Private ClsstringMDetail As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private ClsstringMDetail As String = ""
     Private ClsstringorderDownbymdetID As Object
     Private ClstrssMitemID As Object
     Private CollemsId As Object
-    Private CollemsName As Object
+    ' The name of the table this list is read from is a name the code hides: a plain stand-in holding "".
+    Private CollemsName As String = ""
     Private Item1 As Object
     Private Item2 As Object
     Private Item3 As Object

@@ -128,7 +128,8 @@ Partial Class Frm_ShareHolding
     Private SSHNUMBERREPORTED As Object
     Private SSHPERCENTCODE As Object
     Private SSHPERCENTCODE_EFFECTIVE As Object
-    Private STBLCHANGEINNUMBERSHARECAP As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private STBLCHANGEINNUMBERSHARECAP As String = ""
     Private STBLCHANGEINNUMBERSHARECAP_GRANTBALANCE As Object
     Private STBLCHANGEINNUMBERSHARECAP_SREMARK As Object
     Private STBLCHANGEINNUMBERSHARECAP_SSHDATEOFTRANSACTION As Object

@@ -122,8 +122,10 @@ Partial Class Frm_Share_Capital
     Private g_objFormManager As Object
     Private g_sCaption As Object
     Private g_sUserCode As Object
-    Private gpt As Object
-    Private gsd As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private gpt As String = ""
+    ' A table name the code hides: a plain stand-in holding "".
+    Private gsd As String = ""
     Private idxClassCol As Object
     Private idxClassCol1 As Object
     Private idxClassName As Object

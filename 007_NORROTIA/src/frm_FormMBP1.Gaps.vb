@@ -18,7 +18,8 @@ Partial Class frm_FormMBP1
     End Function
     Private IsDemo As Object
     Private TABLE_DATE As Object
-    Private TABLE_DIRECTOR_DETAILS As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private TABLE_DIRECTOR_DETAILS As String = ""
     Private TABLE_FLAG_N1 As Object
     Private TABLE_INDICATE_NAME As Object
     Private TABLE_MAIN_ID As Object
@@ -40,11 +41,16 @@ Partial Class frm_FormMBP1
         End Function
     End Class
     Private XMLCURRENCY_DEFAULT_VALUE As Object
-    Private XMLTABLE_FORM12_Audit As Object
-    Private XMLTABLE_FORM32_DIRECTOR_DETAILS As Object
-    Private XMLTABLE_FORM32_OTHER_DETAILS As Object
-    Private XMLTABLE_FORM35_Audit As Object
-    Private XMLTABLE_FORM35_DIRECTOR_DETAILS As Object
+    ' A table name the code hides: a plain stand-in holding "".
+    Private XMLTABLE_FORM12_Audit As String = ""
+    ' A table name the code hides: a plain stand-in holding "".
+    Private XMLTABLE_FORM32_DIRECTOR_DETAILS As String = ""
+    ' A table name the code hides: a plain stand-in holding "".
+    Private XMLTABLE_FORM32_OTHER_DETAILS As String = ""
+    ' The name of the table this list is read from is a name the code hides: a plain stand-in holding "".
+    Private XMLTABLE_FORM35_Audit As String = ""
+    ' A table name the code hides: a plain stand-in holding "".
+    Private XMLTABLE_FORM35_DIRECTOR_DETAILS As String = ""
     Private XMLTEXTBOX_DEFAULT_LENGTH As Object
     Private XML_DATE_MMM_Format As Object
     Private objCompany As Object
