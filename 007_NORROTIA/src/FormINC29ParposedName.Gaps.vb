@@ -3,7 +3,12 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class FormINC29ParposedName
     Friend gblMessageHeading As Object
-    Friend gblCIN As Object
+    ''' <summary>The loads and saves pass this as the company id: the company worked on.</summary>
+    Friend ReadOnly Property gblCIN As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Sub EnableDisableForm(ParamArray args() As Object)
     End Sub
     Friend Function FormatString(ParamArray args() As Object) As Object

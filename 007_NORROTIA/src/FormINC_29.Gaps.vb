@@ -8,7 +8,12 @@ Partial Class FormINC_29
     End Function
     Friend NotInheritable Class frmMainForm
         Public Const strProgDesc As String = ""
-        Public Const strTaxYear As String = ""
+        ''' <summary>The loads, saves and deletes pass this as the company id: the company worked on.</summary>
+        Public Shared ReadOnly Property strTaxYear As String
+            Get
+                Return CStr(CLSCompny.c_CompId)
+            End Get
+        End Property
     End Class
     Friend Sub SetFormOptions(ByVal arg1 As Object)
     End Sub
