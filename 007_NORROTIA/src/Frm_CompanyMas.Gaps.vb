@@ -172,6 +172,8 @@ Partial Class Frm_CompanyMas
         WebText_Username.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
         WebText_Password.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
         WebText_Password.UseSystemPasswordChar = True
+        ' Escape closes the form (Frm_CompanyMas_KeyDown), which the form sees first only with KeyPreview.
+        Me.KeyPreview = True
         For Each c As Control In all
             Me.Controls.Remove(c)
             If (TypeOf c Is Label AndAlso c.Text = "") OrElse ((TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl) AndAlso c.Controls.Count = 0) Then Continue For

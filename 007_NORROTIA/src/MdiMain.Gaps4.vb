@@ -127,6 +127,16 @@ Partial Class MdiMain
     End Sub
     Friend Sub phq()
     End Sub
+    ' The dashboard fills the window in front of the MDI area: it steps aside while a screen is open.
+    Private Sub DashboardBehindScreens(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MdiChildActivate
+        If Me.ActiveMdiChild Is Nothing Then Return
+        MainWindoProgress.Visible = False
+        RemoveHandler Me.ActiveMdiChild.FormClosed, AddressOf ScreenClosed
+        AddHandler Me.ActiveMdiChild.FormClosed, AddressOf ScreenClosed
+    End Sub
+    Private Sub ScreenClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        MainWindoProgress.Visible = Not Me.MdiChildren.Any(Function(f) f IsNot sender)
+    End Sub
     ' A split button the code reads and the designer lacks: created with the form, not placed on it.
     Friend pmAuthorised As New System.Windows.Forms.ToolStripSplitButton
     Friend Sub PrintToCrystalReport()

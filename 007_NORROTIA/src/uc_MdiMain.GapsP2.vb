@@ -67,7 +67,7 @@ Partial Public Class uc_MdiMain
         Friend Const [G_REGISTER_CHG] As Integer = 0
         Friend Const [G_REGISTER_MBP] As Integer = 0
         Friend Const [G_REGISTER_MBP_3] As Integer = 0
-        Friend Const [M_QS_NEW] As String = ""
+        Friend Const [M_QS_NEW] As Integer = 0
         Friend Const [SetFinancialPeriod] As String = ""
     End Class
     Friend WithEvents ContextMenuStrip20 As New ContextMenuStrip
