@@ -200,7 +200,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.TabPage25.Controls.Add(Me.Grpothrids)
         Me.TabPage25.Controls.Add(Me.GrpOfficalcontact)
         Me.TabPage25.Controls.Add(Me.gpbOFficialcontct)
-        Me.TabPage25.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459128), CType(LayoutValues.IntAt(459132), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459136), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459140)))
+        Me.TabPage25.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459128), CType(LayoutValues.IntAt(459132), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459136), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459140)))
         Me.TabPage25.Location = New System.Drawing.Point(LayoutValues.IntAt(459144), LayoutValues.IntAt(459148))
         Me.TabPage25.Name = LayoutTexts.TextAt(222734)
         Me.TabPage25.Padding = New System.Windows.Forms.Padding(LayoutValues.IntAt(459152))
@@ -250,7 +250,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblDirectorkey
         '
         Me.lblDirectorkey.AutoSize = LayoutValues.IntAt(459260) <> 0
-        Me.lblDirectorkey.Font = New System.Drawing.Font(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459264), CType(LayoutValues.IntAt(459268), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459272), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459276)))
+        Me.lblDirectorkey.Font = HiddenFont(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459264), CType(LayoutValues.IntAt(459268), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459272), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459276)))
         Me.lblDirectorkey.Location = New System.Drawing.Point(LayoutValues.IntAt(459280), LayoutValues.IntAt(459284))
         Me.lblDirectorkey.Name = LayoutTexts.TextAt(420933)
         Me.lblDirectorkey.Size = New System.Drawing.Size(LayoutValues.IntAt(459288), LayoutValues.IntAt(459292))
@@ -366,7 +366,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblDirectorName
         '
         Me.lblDirectorName.AutoSize = LayoutValues.IntAt(459540) <> 0
-        Me.lblDirectorName.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459544), CType(LayoutValues.IntAt(459548), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459552), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459556)))
+        Me.lblDirectorName.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459544), CType(LayoutValues.IntAt(459548), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459552), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459556)))
         Me.lblDirectorName.Location = New System.Drawing.Point(LayoutValues.IntAt(459560), LayoutValues.IntAt(459564))
         Me.lblDirectorName.Name = LayoutTexts.TextAt(225188)
         Me.lblDirectorName.Size = New System.Drawing.Size(LayoutValues.IntAt(459568), LayoutValues.IntAt(459572))
@@ -377,7 +377,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblDirecPreviousname
         '
         Me.lblDirecPreviousname.AutoSize = LayoutValues.IntAt(459580) <> 0
-        Me.lblDirecPreviousname.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459584), CType(LayoutValues.IntAt(459588), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459592), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459596)))
+        Me.lblDirecPreviousname.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459584), CType(LayoutValues.IntAt(459588), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459592), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459596)))
         Me.lblDirecPreviousname.Location = New System.Drawing.Point(LayoutValues.IntAt(459600), LayoutValues.IntAt(459604))
         Me.lblDirecPreviousname.Name = LayoutTexts.TextAt(240651)
         Me.lblDirecPreviousname.Size = New System.Drawing.Size(LayoutValues.IntAt(459608), LayoutValues.IntAt(459612))
@@ -388,7 +388,7 @@ Partial Class DirectorMasterAddidtionldetails
         'LblDirecbusnme
         '
         Me.LblDirecbusnme.AutoSize = LayoutValues.IntAt(459620) <> 0
-        Me.LblDirecbusnme.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459624), CType(LayoutValues.IntAt(459628), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459632), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459636)))
+        Me.LblDirecbusnme.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459624), CType(LayoutValues.IntAt(459628), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459632), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459636)))
         Me.LblDirecbusnme.Location = New System.Drawing.Point(LayoutValues.IntAt(459640), LayoutValues.IntAt(459644))
         Me.LblDirecbusnme.Name = LayoutTexts.TextAt(225230)
         Me.LblDirecbusnme.Size = New System.Drawing.Size(LayoutValues.IntAt(459648), LayoutValues.IntAt(459652))
@@ -399,7 +399,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblSrNo
         '
         Me.lblSrNo.AutoSize = LayoutValues.IntAt(459660) <> 0
-        Me.lblSrNo.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459664), CType(LayoutValues.IntAt(459668), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459672), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459676)))
+        Me.lblSrNo.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459664), CType(LayoutValues.IntAt(459668), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459672), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459676)))
         Me.lblSrNo.Location = New System.Drawing.Point(LayoutValues.IntAt(459680), LayoutValues.IntAt(459684))
         Me.lblSrNo.Name = LayoutTexts.TextAt(225574)
         Me.lblSrNo.Size = New System.Drawing.Size(LayoutValues.IntAt(459688), LayoutValues.IntAt(459692))
@@ -410,7 +410,7 @@ Partial Class DirectorMasterAddidtionldetails
         'btnIndividual
         '
         Me.btnIndividual.BackColor = System.Drawing.Color.Transparent
-        Me.btnIndividual.Font = New System.Drawing.Font(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459700), CType(LayoutValues.IntAt(459704), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459708), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459712)))
+        Me.btnIndividual.Font = HiddenFont(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459700), CType(LayoutValues.IntAt(459704), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459708), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459712)))
         Me.btnIndividual.Image = My.Resources.Report
         Me.btnIndividual.ImageAlign = CType(LayoutValues.IntAt(459716), System.Drawing.ContentAlignment)
         Me.btnIndividual.Location = New System.Drawing.Point(LayoutValues.IntAt(459720), LayoutValues.IntAt(459724))
@@ -423,7 +423,7 @@ Partial Class DirectorMasterAddidtionldetails
         'btnDirector
         '
         Me.btnDirector.BackColor = System.Drawing.Color.Transparent
-        Me.btnDirector.Font = New System.Drawing.Font(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459744), CType(LayoutValues.IntAt(459748), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459752), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459756)))
+        Me.btnDirector.Font = HiddenFont(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459744), CType(LayoutValues.IntAt(459748), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459752), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459756)))
         Me.btnDirector.ImageAlign = CType(LayoutValues.IntAt(459760), System.Drawing.ContentAlignment)
         Me.btnDirector.Location = New System.Drawing.Point(LayoutValues.IntAt(459764), LayoutValues.IntAt(459768))
         Me.btnDirector.Name = LayoutTexts.TextAt(222272)
@@ -446,7 +446,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         Me.grpStatus.Controls.Add(Me.Rbtactive)
         Me.grpStatus.Controls.Add(Me.rbtinactive)
-        Me.grpStatus.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459812), CType(LayoutValues.IntAt(459816), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459820), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459824)))
+        Me.grpStatus.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459812), CType(LayoutValues.IntAt(459816), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459820), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459824)))
         Me.grpStatus.ForeColor = System.Drawing.Color.Black
         Me.grpStatus.Location = New System.Drawing.Point(LayoutValues.IntAt(459828), LayoutValues.IntAt(459832))
         Me.grpStatus.Name = LayoutTexts.TextAt(358965)
@@ -489,7 +489,7 @@ Partial Class DirectorMasterAddidtionldetails
         'btndeleteOTHRIDS
         '
         Me.btndeleteOTHRIDS.BackColor = System.Drawing.Color.Transparent
-        Me.btndeleteOTHRIDS.Font = New System.Drawing.Font(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459940), CType(LayoutValues.IntAt(459944), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459948), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459952)))
+        Me.btndeleteOTHRIDS.Font = HiddenFont(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(459940), CType(LayoutValues.IntAt(459944), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459948), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459952)))
         Me.btndeleteOTHRIDS.Image = My.Resources.Report
         Me.btndeleteOTHRIDS.ImageAlign = CType(LayoutValues.IntAt(459956), System.Drawing.ContentAlignment)
         Me.btndeleteOTHRIDS.Location = New System.Drawing.Point(LayoutValues.IntAt(459960), LayoutValues.IntAt(459964))
@@ -503,7 +503,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         Me.GrpChkStatusIND.Controls.Add(Me.RbtINDCheckActive)
         Me.GrpChkStatusIND.Controls.Add(Me.RbtINDCheckInActive)
-        Me.GrpChkStatusIND.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459984), CType(LayoutValues.IntAt(459988), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459992), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459996)))
+        Me.GrpChkStatusIND.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(459984), CType(LayoutValues.IntAt(459988), System.Drawing.FontStyle), CType(LayoutValues.IntAt(459992), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(459996)))
         Me.GrpChkStatusIND.ForeColor = System.Drawing.Color.Black
         Me.GrpChkStatusIND.Location = New System.Drawing.Point(LayoutValues.IntAt(460000), LayoutValues.IntAt(460004))
         Me.GrpChkStatusIND.Name = LayoutTexts.TextAt(265486)
@@ -535,7 +535,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         'btnDirCancel
         '
-        Me.btnDirCancel.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460088), CType(LayoutValues.IntAt(460092), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460096), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460100)))
+        Me.btnDirCancel.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460088), CType(LayoutValues.IntAt(460092), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460096), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460100)))
         Me.btnDirCancel.Image = My.Resources.close
         Me.btnDirCancel.ImageAlign = CType(LayoutValues.IntAt(460104), System.Drawing.ContentAlignment)
         Me.btnDirCancel.Location = New System.Drawing.Point(LayoutValues.IntAt(460108), LayoutValues.IntAt(460112))
@@ -547,7 +547,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         'btnDirReset
         '
-        Me.btnDirReset.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460132), CType(LayoutValues.IntAt(460136), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460140), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460144)))
+        Me.btnDirReset.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460132), CType(LayoutValues.IntAt(460136), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460140), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460144)))
         Me.btnDirReset.Image = My.Resources.NewDoc
         Me.btnDirReset.ImageAlign = CType(LayoutValues.IntAt(460148), System.Drawing.ContentAlignment)
         Me.btnDirReset.Location = New System.Drawing.Point(LayoutValues.IntAt(460152), LayoutValues.IntAt(460156))
@@ -559,7 +559,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         'BtnDirclearform
         '
-        Me.BtnDirclearform.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460176), CType(LayoutValues.IntAt(460180), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460184), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460188)))
+        Me.BtnDirclearform.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460176), CType(LayoutValues.IntAt(460180), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460184), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460188)))
         Me.BtnDirclearform.Image = My.Resources.save
         Me.BtnDirclearform.ImageAlign = CType(LayoutValues.IntAt(460192), System.Drawing.ContentAlignment)
         Me.BtnDirclearform.Location = New System.Drawing.Point(LayoutValues.IntAt(460196), LayoutValues.IntAt(460200))
@@ -576,7 +576,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.Grpothrids.Controls.Add(Me.lsvIDdetails)
         Me.Grpothrids.Controls.Add(Me.btndeleteOTHID)
         Me.Grpothrids.Controls.Add(Me.lblnotAvailableidentity)
-        Me.Grpothrids.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460220), CType(LayoutValues.IntAt(460224), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460228), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460232)))
+        Me.Grpothrids.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460220), CType(LayoutValues.IntAt(460224), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460228), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460232)))
         Me.Grpothrids.Location = New System.Drawing.Point(LayoutValues.IntAt(460236), LayoutValues.IntAt(460240))
         Me.Grpothrids.Name = LayoutTexts.TextAt(232723)
         Me.Grpothrids.Size = New System.Drawing.Size(LayoutValues.IntAt(460244), LayoutValues.IntAt(460248))
@@ -588,7 +588,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblnothridnotavailble
         '
         Me.lblnothridnotavailble.AutoSize = LayoutValues.IntAt(460264) <> 0
-        Me.lblnothridnotavailble.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460268), CType(LayoutValues.IntAt(460272), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460276), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460280)))
+        Me.lblnothridnotavailble.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460268), CType(LayoutValues.IntAt(460272), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460276), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460280)))
         Me.lblnothridnotavailble.ForeColor = System.Drawing.Color.Maroon
         Me.lblnothridnotavailble.Location = New System.Drawing.Point(LayoutValues.IntAt(460284), LayoutValues.IntAt(460288))
         Me.lblnothridnotavailble.Name = LayoutTexts.TextAt(229838)
@@ -635,14 +635,9 @@ Partial Class DirectorMasterAddidtionldetails
         '
         'lsvIDdetails
         '
-        Dim idColumns(LayoutValues.IntAt(460392) - 1) As System.Windows.Forms.ColumnHeader
-        idColumns(LayoutValues.IntAt(460396)) = Me.ColumnHeader1
-        idColumns(LayoutValues.IntAt(460400)) = Me.ColumnHeader2
-        idColumns(LayoutValues.IntAt(460404)) = Me.ColumnHeader3
-        idColumns(LayoutValues.IntAt(460408)) = Me.ColumnHeader4
-        idColumns(LayoutValues.IntAt(460412)) = Me.ColumnHeader5
-        Me.lsvIDdetails.Columns.AddRange(idColumns)
-        Me.lsvIDdetails.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460416), CType(LayoutValues.IntAt(460420), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460424), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460428)))
+        ' The column count and positions are hidden values (0 here): the headers go in their numbered order.
+        Me.lsvIDdetails.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5})
+        Me.lsvIDdetails.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460416), CType(LayoutValues.IntAt(460420), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460424), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460428)))
         Me.lsvIDdetails.FullRowSelect = LayoutValues.IntAt(460432) <> 0
         Me.lsvIDdetails.HideSelection = LayoutValues.IntAt(460436) <> 0
         Me.lsvIDdetails.Location = New System.Drawing.Point(LayoutValues.IntAt(460440), LayoutValues.IntAt(460444))
@@ -679,7 +674,7 @@ Partial Class DirectorMasterAddidtionldetails
         'btndeleteOTHID
         '
         Me.btndeleteOTHID.BackColor = System.Drawing.Color.Transparent
-        Me.btndeleteOTHID.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460488), CType(LayoutValues.IntAt(460492), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460496), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460500)))
+        Me.btndeleteOTHID.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460488), CType(LayoutValues.IntAt(460492), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460496), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460500)))
         Me.btndeleteOTHID.Image = My.Resources.delete
         Me.btndeleteOTHID.ImageAlign = CType(LayoutValues.IntAt(460504), System.Drawing.ContentAlignment)
         Me.btndeleteOTHID.Location = New System.Drawing.Point(LayoutValues.IntAt(460508), LayoutValues.IntAt(460512))
@@ -692,7 +687,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblnotAvailableidentity
         '
         Me.lblnotAvailableidentity.AutoSize = LayoutValues.IntAt(460532) <> 0
-        Me.lblnotAvailableidentity.Font = New System.Drawing.Font(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(460536), CType(LayoutValues.IntAt(460540), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460544), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460548)))
+        Me.lblnotAvailableidentity.Font = HiddenFont(LayoutTexts.TextAt(214836), LayoutValues.SingleAt(460536), CType(LayoutValues.IntAt(460540), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460544), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460548)))
         Me.lblnotAvailableidentity.Location = New System.Drawing.Point(LayoutValues.IntAt(460552), LayoutValues.IntAt(460556))
         Me.lblnotAvailableidentity.Name = LayoutTexts.TextAt(223264)
         Me.lblnotAvailableidentity.Size = New System.Drawing.Size(LayoutValues.IntAt(460560), LayoutValues.IntAt(460564))
@@ -722,7 +717,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.GrpOfficalcontact.Controls.Add(Me.lbllinkedbuss)
         Me.GrpOfficalcontact.Controls.Add(Me.lblsecondarybusin)
         Me.GrpOfficalcontact.Controls.Add(Me.lblstreetname)
-        Me.GrpOfficalcontact.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460572), CType(LayoutValues.IntAt(460576), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460580), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460584)))
+        Me.GrpOfficalcontact.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460572), CType(LayoutValues.IntAt(460576), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460580), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460584)))
         Me.GrpOfficalcontact.Location = New System.Drawing.Point(LayoutValues.IntAt(460588), LayoutValues.IntAt(460592))
         Me.GrpOfficalcontact.Name = LayoutTexts.TextAt(222762)
         Me.GrpOfficalcontact.Size = New System.Drawing.Size(LayoutValues.IntAt(460596), LayoutValues.IntAt(460600))
@@ -740,7 +735,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.txtselectednationality.EnterColor = System.Drawing.Color.White
         Me.txtselectednationality.EnterFocusColor = System.Drawing.Color.Lavender
         Me.txtselectednationality.EnterForeColor = System.Drawing.Color.Black
-        Me.txtselectednationality.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460620), CType(LayoutValues.IntAt(460624), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460628), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460632)))
+        Me.txtselectednationality.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460620), CType(LayoutValues.IntAt(460624), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460628), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460632)))
         Me.txtselectednationality.ForeColor = System.Drawing.Color.Black
         Me.txtselectednationality.HelpString = ""
         Me.txtselectednationality.InputType = CType(LayoutValues.IntAt(460636), WebControl.WebTextBox.INPUTTYPES_SETTINGS)
@@ -835,7 +830,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblphilIDTYPE
         '
         Me.lblphilIDTYPE.AutoSize = LayoutValues.IntAt(460864) <> 0
-        Me.lblphilIDTYPE.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460868), CType(LayoutValues.IntAt(460872), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460876), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460880)))
+        Me.lblphilIDTYPE.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(460868), CType(LayoutValues.IntAt(460872), System.Drawing.FontStyle), CType(LayoutValues.IntAt(460876), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(460880)))
         Me.lblphilIDTYPE.Location = New System.Drawing.Point(LayoutValues.IntAt(460884), LayoutValues.IntAt(460888))
         Me.lblphilIDTYPE.Name = LayoutTexts.TextAt(688653)
         Me.lblphilIDTYPE.Size = New System.Drawing.Size(LayoutValues.IntAt(460892), LayoutValues.IntAt(460896))
@@ -1210,7 +1205,7 @@ Partial Class DirectorMasterAddidtionldetails
         Me.gpbOFficialcontct.Controls.Add(Me.lblDirRemarks)
         Me.gpbOFficialcontct.Controls.Add(Me.lblDirRemarksNote)
         Me.gpbOFficialcontct.Controls.Add(Me.GrpChkStatusMailID)
-        Me.gpbOFficialcontct.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(461756), CType(LayoutValues.IntAt(461760), System.Drawing.FontStyle), CType(LayoutValues.IntAt(461764), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(461768)))
+        Me.gpbOFficialcontct.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(461756), CType(LayoutValues.IntAt(461760), System.Drawing.FontStyle), CType(LayoutValues.IntAt(461764), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(461768)))
         Me.gpbOFficialcontct.Location = New System.Drawing.Point(LayoutValues.IntAt(461772), LayoutValues.IntAt(461776))
         Me.gpbOFficialcontct.Name = LayoutTexts.TextAt(227117)
         Me.gpbOFficialcontct.Size = New System.Drawing.Size(LayoutValues.IntAt(461780), LayoutValues.IntAt(461784))
@@ -1247,7 +1242,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblnodatarecrdssvilbe
         '
         Me.lblnodatarecrdssvilbe.AutoSize = LayoutValues.IntAt(461856) <> 0
-        Me.lblnodatarecrdssvilbe.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(461860), CType(LayoutValues.IntAt(461864), System.Drawing.FontStyle), CType(LayoutValues.IntAt(461868), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(461872)))
+        Me.lblnodatarecrdssvilbe.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(461860), CType(LayoutValues.IntAt(461864), System.Drawing.FontStyle), CType(LayoutValues.IntAt(461868), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(461872)))
         Me.lblnodatarecrdssvilbe.Location = New System.Drawing.Point(LayoutValues.IntAt(461876), LayoutValues.IntAt(461880))
         Me.lblnodatarecrdssvilbe.Name = LayoutTexts.TextAt(688753)
         Me.lblnodatarecrdssvilbe.Size = New System.Drawing.Size(LayoutValues.IntAt(461884), LayoutValues.IntAt(461888))
@@ -1299,7 +1294,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblDirCategory
         '
         Me.lblDirCategory.AutoSize = LayoutValues.IntAt(462004) <> 0
-        Me.lblDirCategory.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462008), CType(LayoutValues.IntAt(462012), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462016), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462020)))
+        Me.lblDirCategory.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462008), CType(LayoutValues.IntAt(462012), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462016), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462020)))
         Me.lblDirCategory.Location = New System.Drawing.Point(LayoutValues.IntAt(462024), LayoutValues.IntAt(462028))
         Me.lblDirCategory.Name = LayoutTexts.TextAt(290331)
         Me.lblDirCategory.Size = New System.Drawing.Size(LayoutValues.IntAt(462032), LayoutValues.IntAt(462036))
@@ -1355,7 +1350,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblDirRemarksNote
         '
         Me.lblDirRemarksNote.AutoSize = LayoutValues.IntAt(462148) <> 0
-        Me.lblDirRemarksNote.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462152), CType(LayoutValues.IntAt(462156), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462160), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462164)))
+        Me.lblDirRemarksNote.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462152), CType(LayoutValues.IntAt(462156), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462160), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462164)))
         Me.lblDirRemarksNote.Location = New System.Drawing.Point(LayoutValues.IntAt(462168), LayoutValues.IntAt(462172))
         Me.lblDirRemarksNote.Name = LayoutTexts.TextAt(688928)
         Me.lblDirRemarksNote.Size = New System.Drawing.Size(LayoutValues.IntAt(462176), LayoutValues.IntAt(462180))
@@ -1367,7 +1362,7 @@ Partial Class DirectorMasterAddidtionldetails
         '
         Me.GrpChkStatusMailID.Controls.Add(Me.RbtMAILINGCheckActive)
         Me.GrpChkStatusMailID.Controls.Add(Me.RbtMAILINGCheckInActive)
-        Me.GrpChkStatusMailID.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462188), CType(LayoutValues.IntAt(462192), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462196), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462200)))
+        Me.GrpChkStatusMailID.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462188), CType(LayoutValues.IntAt(462192), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462196), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462200)))
         Me.GrpChkStatusMailID.ForeColor = System.Drawing.Color.Black
         Me.GrpChkStatusMailID.Location = New System.Drawing.Point(LayoutValues.IntAt(462204), LayoutValues.IntAt(462208))
         Me.GrpChkStatusMailID.Name = LayoutTexts.TextAt(420606)
@@ -1400,7 +1395,7 @@ Partial Class DirectorMasterAddidtionldetails
         'lblStatusMessage
         '
         Me.lblStatusMessage.AutoSize = LayoutValues.IntAt(462292) <> 0
-        Me.lblStatusMessage.Font = New System.Drawing.Font(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462296), CType(LayoutValues.IntAt(462300), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462304), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462308)))
+        Me.lblStatusMessage.Font = HiddenFont(LayoutTexts.TextAt(214097), LayoutValues.SingleAt(462296), CType(LayoutValues.IntAt(462300), System.Drawing.FontStyle), CType(LayoutValues.IntAt(462304), System.Drawing.GraphicsUnit), CByte(LayoutValues.IntAt(462308)))
         Me.lblStatusMessage.ForeColor = System.Drawing.Color.Green
         Me.lblStatusMessage.Location = New System.Drawing.Point(LayoutValues.IntAt(462312), LayoutValues.IntAt(462316))
         Me.lblStatusMessage.Margin = New System.Windows.Forms.Padding(LayoutValues.IntAt(462320), LayoutValues.IntAt(462324), LayoutValues.IntAt(462328), LayoutValues.IntAt(462332))

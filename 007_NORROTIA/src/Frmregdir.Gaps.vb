@@ -16,7 +16,7 @@ Partial Class Frmregdir
         Public Shared htmldoc As Object
     End Class
     Friend NotInheritable Class GeneralFunctions
-        Public Const GETFlageVal As String = ""
+        Public Const GETFlageVal As Integer = 0
         Public Const GetCin As String = ""
     End Class
     Friend NotInheritable Class ReadData
