@@ -94,25 +94,3 @@ Partial Public Class frm_FormGNL2
     End Class
     Private Const TypeCode As String = ""
 End Class
-
-' The GNL-2 and GNL-3 designers give some fonts a hidden family and size (A.k.sj / A.j.aaor) and some
-' labels and pickers a hidden alignment or format (A.j.re), whose stand-ins hand out "" and 0. A font of size 0 cannot be made,
-' so such a font stays the default one.
-Friend Module HiddenFonts
-    Friend Function HiddenFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As FontStyle, ByVal unit As GraphicsUnit, ByVal gdiCharSet As Byte) As Font
-        If emSize <= 0 Then Return Control.DefaultFont
-        Return New Font(familyName, emSize, style, unit, gdiCharSet)
-    End Function
-
-    ' A hidden text alignment (A.j.re) is 0, which no ContentAlignment holds: such a control keeps its default alignment.
-    Friend Function HiddenAlignment(ByVal value As Integer) As ContentAlignment
-        If value = 0 Then Return ContentAlignment.TopLeft
-        Return CType(value, ContentAlignment)
-    End Function
-
-    ' A hidden date format (A.j.re) is 0, which no DateTimePickerFormat holds: such a picker keeps its default (Long) format.
-    Friend Function HiddenPickerFormat(ByVal value As Integer) As DateTimePickerFormat
-        If value = 0 Then Return DateTimePickerFormat.Long
-        Return CType(value, DateTimePickerFormat)
-    End Function
-End Module

@@ -17,10 +17,9 @@ Partial Class frm_LogIN
         End Get
     End Property
 
-    ''' <summary>A missing value (Nothing or DBNull) gives the default; anything else is handed back.</summary>
-    Private Function RL(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
-        If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
-        Return value
+    ' A missing value (Nothing or DBNull) gives the default (NullHelpers.NullToString).
+    Private Function RL(ByVal value As Object, Optional ByVal defaultValue As String = "") As String
+        Return NullToString(value, defaultValue)
     End Function
     Private ReadOnly Property RL_msgBox_Cation As String
         Get

@@ -92,7 +92,7 @@ Partial Class frm_About
         Me.BackgroundPanel.Controls.Add(Me.lbl_Ver)
         Me.BackgroundPanel.CornerType = CType(ResourceLoader.dx(48), UIComponents.CornerType)
         Me.BackgroundPanel.Dock = CType(ResourceLoader.dx(52), System.Windows.Forms.DockStyle)
-        Me.BackgroundPanel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(56), CType(ResourceLoader.dx(60), System.Drawing.FontStyle), CType(ResourceLoader.dx(64), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(68)))
+        Me.BackgroundPanel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(56), CType(ResourceLoader.dx(60), System.Drawing.FontStyle), CType(ResourceLoader.dx(64), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(68)))
         Me.BackgroundPanel.Gradient.End = System.Drawing.Color.White
         Me.BackgroundPanel.Gradient.Start = System.Drawing.Color.White
         Me.BackgroundPanel.GradientMode = CType(ResourceLoader.dx(72), System.Drawing.Drawing2D.LinearGradientMode)
@@ -105,7 +105,7 @@ Partial Class frm_About
         '
         Me.ProductLabel.AutoSize = ResourceLoader.dx(96) <> 0
         Me.ProductLabel.BackColor = System.Drawing.Color.Transparent
-        Me.ProductLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(100), CType(ResourceLoader.dx(104), System.Drawing.FontStyle), CType(ResourceLoader.dx(108), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(112)))
+        Me.ProductLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(100), CType(ResourceLoader.dx(104), System.Drawing.FontStyle), CType(ResourceLoader.dx(108), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(112)))
         Me.ProductLabel.ForeColor = System.Drawing.Color.Black
         Me.ProductLabel.Location = New System.Drawing.Point(ResourceLoader.dx(116), ResourceLoader.dx(120))
         Me.ProductLabel.Name = ResourceHolder.gj(226)
@@ -117,7 +117,7 @@ Partial Class frm_About
         '
         Me.CompanyLabel.AutoSize = ResourceLoader.dx(136) <> 0
         Me.CompanyLabel.BackColor = System.Drawing.Color.Transparent
-        Me.CompanyLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(140), CType(ResourceLoader.dx(144), System.Drawing.FontStyle), CType(ResourceLoader.dx(148), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(152)))
+        Me.CompanyLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(140), CType(ResourceLoader.dx(144), System.Drawing.FontStyle), CType(ResourceLoader.dx(148), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(152)))
         Me.CompanyLabel.ForeColor = System.Drawing.Color.Black
         Me.CompanyLabel.Location = New System.Drawing.Point(ResourceLoader.dx(156), ResourceLoader.dx(160))
         Me.CompanyLabel.Name = ResourceHolder.gj(244)
@@ -129,7 +129,7 @@ Partial Class frm_About
         '
         Me.CopyrightLabel.AutoSize = ResourceLoader.dx(176) <> 0
         Me.CopyrightLabel.BackColor = System.Drawing.Color.Transparent
-        Me.CopyrightLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(180), CType(ResourceLoader.dx(184), System.Drawing.FontStyle), CType(ResourceLoader.dx(188), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(192)))
+        Me.CopyrightLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(180), CType(ResourceLoader.dx(184), System.Drawing.FontStyle), CType(ResourceLoader.dx(188), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(192)))
         Me.CopyrightLabel.ForeColor = System.Drawing.Color.Black
         Me.CopyrightLabel.Location = New System.Drawing.Point(ResourceLoader.dx(196), ResourceLoader.dx(200))
         Me.CopyrightLabel.Name = ResourceHolder.gj(259)
@@ -140,9 +140,9 @@ Partial Class frm_About
         'WebsiteButton
         '
         Me.WebsiteButton.BackColor = System.Drawing.Color.Transparent
-        Me.WebsiteButton.Font = AboutFont(ResourceHolder.gj(274), ResourceLoader.aau(216), CType(ResourceLoader.dx(220), System.Drawing.FontStyle), CType(ResourceLoader.dx(224), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(228)))
+        Me.WebsiteButton.Font = HiddenFont(ResourceHolder.gj(274), ResourceLoader.aau(216), CType(ResourceLoader.dx(220), System.Drawing.FontStyle), CType(ResourceLoader.dx(224), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(228)))
         Me.WebsiteButton.Image = Resources2.Import
-        Me.WebsiteButton.ImageAlign = AboutAlignment(ResourceLoader.dx(232), System.Drawing.ContentAlignment.MiddleCenter)
+        Me.WebsiteButton.ImageAlign = HiddenAlignment(ResourceLoader.dx(232), System.Drawing.ContentAlignment.MiddleCenter)
         Me.WebsiteButton.Location = New System.Drawing.Point(ResourceLoader.dx(236), ResourceLoader.dx(240))
         Me.WebsiteButton.Name = ResourceHolder.gj(315)
         Me.WebsiteButton.Size = New System.Drawing.Size(ResourceLoader.dx(244), ResourceLoader.dx(248))
@@ -177,7 +177,7 @@ Partial Class frm_About
         'CloseButton
         '
         Me.CloseButton.Image = Resources2.close
-        Me.CloseButton.ImageAlign = AboutAlignment(ResourceLoader.dx(320), System.Drawing.ContentAlignment.MiddleCenter)
+        Me.CloseButton.ImageAlign = HiddenAlignment(ResourceLoader.dx(320), System.Drawing.ContentAlignment.MiddleCenter)
         Me.CloseButton.Location = New System.Drawing.Point(ResourceLoader.dx(324), ResourceLoader.dx(328))
         Me.CloseButton.Name = ResourceHolder.gj(398)
         Me.CloseButton.Size = New System.Drawing.Size(ResourceLoader.dx(332), ResourceLoader.dx(336))
@@ -188,7 +188,7 @@ Partial Class frm_About
         'EmailLinkLabel
         '
         Me.EmailLinkLabel.BackColor = System.Drawing.Color.Transparent
-        Me.EmailLinkLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(348), CType(ResourceLoader.dx(352), System.Drawing.FontStyle), CType(ResourceLoader.dx(356), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(360)))
+        Me.EmailLinkLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(348), CType(ResourceLoader.dx(352), System.Drawing.FontStyle), CType(ResourceLoader.dx(356), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(360)))
         Me.EmailLinkLabel.ForeColor = System.Drawing.Color.MidnightBlue
         Me.EmailLinkLabel.LinkColor = System.Drawing.Color.Blue
         Me.EmailLinkLabel.LinkVisited = ResourceLoader.dx(364) <> 0
@@ -198,14 +198,14 @@ Partial Class frm_About
         Me.EmailLinkLabel.TabIndex = ResourceLoader.dx(384)
         Me.EmailLinkLabel.TabStop = ResourceLoader.dx(388) <> 0
         Me.EmailLinkLabel.Text = resources.GetString(ResourceHolder.gj(451))
-        Me.EmailLinkLabel.TextAlign = AboutAlignment(ResourceLoader.dx(392), System.Drawing.ContentAlignment.TopLeft)
+        Me.EmailLinkLabel.TextAlign = HiddenAlignment(ResourceLoader.dx(392), System.Drawing.ContentAlignment.TopLeft)
         Me.EmailLinkLabel.VisitedLinkColor = System.Drawing.Color.Blue
         '
         'Label12
         '
         Me.Label12.AutoSize = ResourceLoader.dx(396) <> 0
         Me.Label12.BackColor = System.Drawing.Color.Transparent
-        Me.Label12.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(400), CType(ResourceLoader.dx(404), System.Drawing.FontStyle), CType(ResourceLoader.dx(408), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(412)))
+        Me.Label12.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(400), CType(ResourceLoader.dx(404), System.Drawing.FontStyle), CType(ResourceLoader.dx(408), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(412)))
         Me.Label12.ForeColor = System.Drawing.Color.Black
         Me.Label12.Location = New System.Drawing.Point(ResourceLoader.dx(416), ResourceLoader.dx(420))
         Me.Label12.Name = ResourceHolder.gj(482)
@@ -215,7 +215,7 @@ Partial Class frm_About
         '
         'LicenseTextLabel
         '
-        Me.LicenseTextLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(436), CType(ResourceLoader.dx(440), System.Drawing.FontStyle), CType(ResourceLoader.dx(444), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(448)))
+        Me.LicenseTextLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(436), CType(ResourceLoader.dx(440), System.Drawing.FontStyle), CType(ResourceLoader.dx(444), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(448)))
         Me.LicenseTextLabel.Location = New System.Drawing.Point(ResourceLoader.dx(452), ResourceLoader.dx(456))
         Me.LicenseTextLabel.Name = ResourceHolder.gj(530)
         Me.LicenseTextLabel.Size = New System.Drawing.Size(ResourceLoader.dx(460), ResourceLoader.dx(464))
@@ -225,7 +225,7 @@ Partial Class frm_About
         'SupportButton
         '
         Me.SupportButton.BackColor = System.Drawing.Color.FromArgb(ResourceLoader.dx(472), ResourceLoader.dx(476), ResourceLoader.dx(480))
-        Me.SupportButton.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(484), CType(ResourceLoader.dx(488), System.Drawing.FontStyle), CType(ResourceLoader.dx(492), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(496)))
+        Me.SupportButton.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(484), CType(ResourceLoader.dx(488), System.Drawing.FontStyle), CType(ResourceLoader.dx(492), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(496)))
         Me.SupportButton.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.SupportButton.Location = New System.Drawing.Point(ResourceLoader.dx(500), ResourceLoader.dx(504))
         Me.SupportButton.Name = ResourceHolder.gj(570)
@@ -237,7 +237,7 @@ Partial Class frm_About
         'DocumentationButton
         '
         Me.DocumentationButton.BackColor = System.Drawing.Color.FromArgb(ResourceLoader.dx(524), ResourceLoader.dx(528), ResourceLoader.dx(532))
-        Me.DocumentationButton.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(536), CType(ResourceLoader.dx(540), System.Drawing.FontStyle), CType(ResourceLoader.dx(544), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(548)))
+        Me.DocumentationButton.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(536), CType(ResourceLoader.dx(540), System.Drawing.FontStyle), CType(ResourceLoader.dx(544), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(548)))
         Me.DocumentationButton.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
         Me.DocumentationButton.Location = New System.Drawing.Point(ResourceLoader.dx(552), ResourceLoader.dx(556))
         Me.DocumentationButton.Name = ResourceHolder.gj(652)
@@ -250,7 +250,7 @@ Partial Class frm_About
         '
         Me.DateLabel.AutoSize = ResourceLoader.dx(576) <> 0
         Me.DateLabel.BackColor = System.Drawing.Color.Transparent
-        Me.DateLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(580), CType(ResourceLoader.dx(584), System.Drawing.FontStyle), CType(ResourceLoader.dx(588), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(592)))
+        Me.DateLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(580), CType(ResourceLoader.dx(584), System.Drawing.FontStyle), CType(ResourceLoader.dx(588), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(592)))
         Me.DateLabel.ForeColor = System.Drawing.Color.Black
         Me.DateLabel.Location = New System.Drawing.Point(ResourceLoader.dx(596), ResourceLoader.dx(600))
         Me.DateLabel.Name = ResourceHolder.gj(736)
@@ -262,7 +262,7 @@ Partial Class frm_About
         '
         Me.NameLabel.AutoSize = ResourceLoader.dx(616) <> 0
         Me.NameLabel.BackColor = System.Drawing.Color.Transparent
-        Me.NameLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(620), CType(ResourceLoader.dx(624), System.Drawing.FontStyle), CType(ResourceLoader.dx(628), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(632)))
+        Me.NameLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(620), CType(ResourceLoader.dx(624), System.Drawing.FontStyle), CType(ResourceLoader.dx(628), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(632)))
         Me.NameLabel.ForeColor = System.Drawing.Color.Black
         Me.NameLabel.Location = New System.Drawing.Point(ResourceLoader.dx(636), ResourceLoader.dx(640))
         Me.NameLabel.Name = ResourceHolder.gj(784)
@@ -274,7 +274,7 @@ Partial Class frm_About
         '
         Me.OwnerLabel.AutoSize = ResourceLoader.dx(656) <> 0
         Me.OwnerLabel.BackColor = System.Drawing.Color.Transparent
-        Me.OwnerLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(660), CType(ResourceLoader.dx(664), System.Drawing.FontStyle), CType(ResourceLoader.dx(668), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(672)))
+        Me.OwnerLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(660), CType(ResourceLoader.dx(664), System.Drawing.FontStyle), CType(ResourceLoader.dx(668), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(672)))
         Me.OwnerLabel.ForeColor = System.Drawing.Color.Black
         Me.OwnerLabel.Location = New System.Drawing.Point(ResourceLoader.dx(676), ResourceLoader.dx(680))
         Me.OwnerLabel.Name = ResourceHolder.gj(826)
@@ -286,7 +286,7 @@ Partial Class frm_About
         '
         Me.BuiltLabel.AutoSize = ResourceLoader.dx(696) <> 0
         Me.BuiltLabel.BackColor = System.Drawing.Color.Transparent
-        Me.BuiltLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(700), CType(ResourceLoader.dx(704), System.Drawing.FontStyle), CType(ResourceLoader.dx(708), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(712)))
+        Me.BuiltLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(700), CType(ResourceLoader.dx(704), System.Drawing.FontStyle), CType(ResourceLoader.dx(708), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(712)))
         Me.BuiltLabel.ForeColor = System.Drawing.Color.Black
         Me.BuiltLabel.Location = New System.Drawing.Point(ResourceLoader.dx(716), ResourceLoader.dx(720))
         Me.BuiltLabel.Name = ResourceHolder.gj(872)
@@ -298,7 +298,7 @@ Partial Class frm_About
         '
         Me.OsLabel.AutoSize = ResourceLoader.dx(736) <> 0
         Me.OsLabel.BackColor = System.Drawing.Color.Transparent
-        Me.OsLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(740), CType(ResourceLoader.dx(744), System.Drawing.FontStyle), CType(ResourceLoader.dx(748), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(752)))
+        Me.OsLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(740), CType(ResourceLoader.dx(744), System.Drawing.FontStyle), CType(ResourceLoader.dx(748), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(752)))
         Me.OsLabel.ForeColor = System.Drawing.Color.Black
         Me.OsLabel.Location = New System.Drawing.Point(ResourceLoader.dx(756), ResourceLoader.dx(760))
         Me.OsLabel.Name = ResourceHolder.gj(992)
@@ -310,7 +310,7 @@ Partial Class frm_About
         '
         Me.SizeLabel.AutoSize = ResourceLoader.dx(776) <> 0
         Me.SizeLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SizeLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(780), CType(ResourceLoader.dx(784), System.Drawing.FontStyle), CType(ResourceLoader.dx(788), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(792)))
+        Me.SizeLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(780), CType(ResourceLoader.dx(784), System.Drawing.FontStyle), CType(ResourceLoader.dx(788), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(792)))
         Me.SizeLabel.ForeColor = System.Drawing.Color.Black
         Me.SizeLabel.Location = New System.Drawing.Point(ResourceLoader.dx(796), ResourceLoader.dx(800))
         Me.SizeLabel.Name = ResourceHolder.gj(1064)
@@ -322,7 +322,7 @@ Partial Class frm_About
         '
         Me.ModelLabel.AutoSize = ResourceLoader.dx(816) <> 0
         Me.ModelLabel.BackColor = System.Drawing.Color.Transparent
-        Me.ModelLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(820), CType(ResourceLoader.dx(824), System.Drawing.FontStyle), CType(ResourceLoader.dx(828), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(832)))
+        Me.ModelLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(820), CType(ResourceLoader.dx(824), System.Drawing.FontStyle), CType(ResourceLoader.dx(828), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(832)))
         Me.ModelLabel.ForeColor = System.Drawing.Color.Black
         Me.ModelLabel.Location = New System.Drawing.Point(ResourceLoader.dx(836), ResourceLoader.dx(840))
         Me.ModelLabel.Name = ResourceHolder.gj(1235)
@@ -334,7 +334,7 @@ Partial Class frm_About
         '
         Me.RegionLabel.AutoSize = ResourceLoader.dx(856) <> 0
         Me.RegionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.RegionLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(860), CType(ResourceLoader.dx(864), System.Drawing.FontStyle), CType(ResourceLoader.dx(868), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(872)))
+        Me.RegionLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(860), CType(ResourceLoader.dx(864), System.Drawing.FontStyle), CType(ResourceLoader.dx(868), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(872)))
         Me.RegionLabel.ForeColor = System.Drawing.Color.Black
         Me.RegionLabel.Location = New System.Drawing.Point(ResourceLoader.dx(876), ResourceLoader.dx(880))
         Me.RegionLabel.Name = ResourceHolder.gj(1297)
@@ -346,7 +346,7 @@ Partial Class frm_About
         '
         Me.HomepageLinkLabel.AutoSize = ResourceLoader.dx(896) <> 0
         Me.HomepageLinkLabel.BackColor = System.Drawing.Color.Transparent
-        Me.HomepageLinkLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(900), CType(ResourceLoader.dx(904), System.Drawing.FontStyle), CType(ResourceLoader.dx(908), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(912)))
+        Me.HomepageLinkLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(900), CType(ResourceLoader.dx(904), System.Drawing.FontStyle), CType(ResourceLoader.dx(908), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(912)))
         Me.HomepageLinkLabel.ForeColor = System.Drawing.Color.MidnightBlue
         Me.HomepageLinkLabel.LinkColor = System.Drawing.Color.Blue
         Me.HomepageLinkLabel.LinkVisited = ResourceLoader.dx(916) <> 0
@@ -362,7 +362,7 @@ Partial Class frm_About
         '
         Me.Label24.AutoSize = ResourceLoader.dx(944) <> 0
         Me.Label24.BackColor = System.Drawing.Color.Transparent
-        Me.Label24.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(948), CType(ResourceLoader.dx(952), System.Drawing.FontStyle), CType(ResourceLoader.dx(956), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(960)))
+        Me.Label24.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(948), CType(ResourceLoader.dx(952), System.Drawing.FontStyle), CType(ResourceLoader.dx(956), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(960)))
         Me.Label24.ForeColor = System.Drawing.Color.Black
         Me.Label24.Location = New System.Drawing.Point(ResourceLoader.dx(964), ResourceLoader.dx(968))
         Me.Label24.Name = ResourceHolder.gj(1500)
@@ -374,7 +374,7 @@ Partial Class frm_About
         '
         Me.EditionLabel.AutoSize = ResourceLoader.dx(984) <> 0
         Me.EditionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.EditionLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(988), CType(ResourceLoader.dx(992), System.Drawing.FontStyle), CType(ResourceLoader.dx(996), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1000)))
+        Me.EditionLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(988), CType(ResourceLoader.dx(992), System.Drawing.FontStyle), CType(ResourceLoader.dx(996), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1000)))
         Me.EditionLabel.ForeColor = System.Drawing.Color.Black
         Me.EditionLabel.Location = New System.Drawing.Point(ResourceLoader.dx(1004), ResourceLoader.dx(1008))
         Me.EditionLabel.Name = ResourceHolder.gj(1600)
@@ -386,7 +386,7 @@ Partial Class frm_About
         '
         Me.LicenseeLabel.AutoSize = ResourceLoader.dx(1024) <> 0
         Me.LicenseeLabel.BackColor = System.Drawing.Color.Transparent
-        Me.LicenseeLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(1028), CType(ResourceLoader.dx(1032), System.Drawing.FontStyle), CType(ResourceLoader.dx(1036), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1040)))
+        Me.LicenseeLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(1028), CType(ResourceLoader.dx(1032), System.Drawing.FontStyle), CType(ResourceLoader.dx(1036), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1040)))
         Me.LicenseeLabel.ForeColor = System.Drawing.Color.Black
         Me.LicenseeLabel.Location = New System.Drawing.Point(ResourceLoader.dx(1044), ResourceLoader.dx(1048))
         Me.LicenseeLabel.Name = ResourceHolder.gj(1656)
@@ -398,7 +398,7 @@ Partial Class frm_About
         '
         Me.ContactLabel.AutoSize = ResourceLoader.dx(1064) <> 0
         Me.ContactLabel.BackColor = System.Drawing.Color.Transparent
-        Me.ContactLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(1068), CType(ResourceLoader.dx(1072), System.Drawing.FontStyle), CType(ResourceLoader.dx(1076), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1080)))
+        Me.ContactLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(1068), CType(ResourceLoader.dx(1072), System.Drawing.FontStyle), CType(ResourceLoader.dx(1076), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1080)))
         Me.ContactLabel.ForeColor = System.Drawing.Color.Black
         Me.ContactLabel.Location = New System.Drawing.Point(ResourceLoader.dx(1084), ResourceLoader.dx(1088))
         Me.ContactLabel.Name = ResourceHolder.gj(1690)
@@ -418,38 +418,38 @@ Partial Class frm_About
         'ActivationLabel
         '
         Me.ActivationLabel.AutoSize = ResourceLoader.dx(1128) <> 0
-        Me.ActivationLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(1132), CType(ResourceLoader.dx(1136), System.Drawing.FontStyle), CType(ResourceLoader.dx(1140), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1144)))
+        Me.ActivationLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(1132), CType(ResourceLoader.dx(1136), System.Drawing.FontStyle), CType(ResourceLoader.dx(1140), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1144)))
         Me.ActivationLabel.ForeColor = System.Drawing.Color.Black
         Me.ActivationLabel.Location = New System.Drawing.Point(ResourceLoader.dx(1148), ResourceLoader.dx(1152))
         Me.ActivationLabel.Name = ResourceHolder.gj(1780)
         Me.ActivationLabel.Size = New System.Drawing.Size(ResourceLoader.dx(1156), ResourceLoader.dx(1160))
         Me.ActivationLabel.TabIndex = ResourceLoader.dx(1164)
         Me.ActivationLabel.Text = ResourceHolder.gj(1795)
-        Me.ActivationLabel.TextAlign = AboutAlignment(ResourceLoader.dx(1168), System.Drawing.ContentAlignment.TopLeft)
+        Me.ActivationLabel.TextAlign = HiddenAlignment(ResourceLoader.dx(1168), System.Drawing.ContentAlignment.TopLeft)
         '
         'ActivationDateLabel
         '
         Me.ActivationDateLabel.AutoSize = ResourceLoader.dx(1172) <> 0
-        Me.ActivationDateLabel.Font = AboutFont(ResourceHolder.gj(182), ResourceLoader.aau(1176), CType(ResourceLoader.dx(1180), System.Drawing.FontStyle), CType(ResourceLoader.dx(1184), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1188)))
+        Me.ActivationDateLabel.Font = HiddenFont(ResourceHolder.gj(182), ResourceLoader.aau(1176), CType(ResourceLoader.dx(1180), System.Drawing.FontStyle), CType(ResourceLoader.dx(1184), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1188)))
         Me.ActivationDateLabel.ForeColor = System.Drawing.Color.Black
         Me.ActivationDateLabel.Location = New System.Drawing.Point(ResourceLoader.dx(1192), ResourceLoader.dx(1196))
         Me.ActivationDateLabel.Name = ResourceHolder.gj(1832)
         Me.ActivationDateLabel.Size = New System.Drawing.Size(ResourceLoader.dx(1200), ResourceLoader.dx(1204))
         Me.ActivationDateLabel.TabIndex = ResourceLoader.dx(1208)
         Me.ActivationDateLabel.Text = ResourceHolder.gj(1869)
-        Me.ActivationDateLabel.TextAlign = AboutAlignment(ResourceLoader.dx(1212), System.Drawing.ContentAlignment.TopLeft)
+        Me.ActivationDateLabel.TextAlign = HiddenAlignment(ResourceLoader.dx(1212), System.Drawing.ContentAlignment.TopLeft)
         '
         'lbl_Ver
         '
         Me.lbl_Ver.AutoSize = ResourceLoader.dx(1216) <> 0
-        Me.lbl_Ver.Font = AboutFont(ResourceHolder.gj(1882), ResourceLoader.aau(1220), CType(ResourceLoader.dx(1224), System.Drawing.FontStyle), CType(ResourceLoader.dx(1228), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1232)))
+        Me.lbl_Ver.Font = HiddenFont(ResourceHolder.gj(1882), ResourceLoader.aau(1220), CType(ResourceLoader.dx(1224), System.Drawing.FontStyle), CType(ResourceLoader.dx(1228), System.Drawing.GraphicsUnit), CByte(ResourceLoader.dx(1232)))
         Me.lbl_Ver.ForeColor = System.Drawing.Color.MidnightBlue
         Me.lbl_Ver.Location = New System.Drawing.Point(ResourceLoader.dx(1236), ResourceLoader.dx(1240))
         Me.lbl_Ver.Name = ResourceHolder.gj(1905)
         Me.lbl_Ver.Size = New System.Drawing.Size(ResourceLoader.dx(1244), ResourceLoader.dx(1248))
         Me.lbl_Ver.TabIndex = ResourceLoader.dx(1252)
         Me.lbl_Ver.Text = ResourceHolder.gj(1869)
-        Me.lbl_Ver.TextAlign = AboutAlignment(ResourceLoader.dx(1256), System.Drawing.ContentAlignment.TopLeft)
+        Me.lbl_Ver.TextAlign = HiddenAlignment(ResourceLoader.dx(1256), System.Drawing.ContentAlignment.TopLeft)
         '
         'frm_About
         '

@@ -74,22 +74,4 @@ Public Class frm_About
         End Try
     End Sub
 
-    ''' <summary>
-    ''' The designer's fonts take their family and size from hidden values (ResourceHolder.gj,
-    ''' ResourceLoader.aau). While those are empty, no font can be made from them and the control
-    ''' keeps the form's default font (Nothing).
-    ''' </summary>
-    Private Shared Function AboutFont(ByVal familyName As String, ByVal emSize As Single, ByVal style As System.Drawing.FontStyle, ByVal unit As System.Drawing.GraphicsUnit, ByVal gdiCharSet As Byte) As System.Drawing.Font
-        If String.IsNullOrEmpty(familyName) OrElse emSize <= 0 Then Return Nothing
-        Return New System.Drawing.Font(familyName, emSize, style, unit, gdiCharSet)
-    End Function
-
-    ''' <summary>
-    ''' An alignment the designer takes from a hidden value (ResourceLoader.dx) is 0 while that is
-    ''' empty, which no ContentAlignment holds: the control then keeps its default alignment.
-    ''' </summary>
-    Private Shared Function AboutAlignment(ByVal value As Integer, ByVal defaultAlignment As System.Drawing.ContentAlignment) As System.Drawing.ContentAlignment
-        If value = 0 Then Return defaultAlignment
-        Return CType(value, System.Drawing.ContentAlignment)
-    End Function
 End Class

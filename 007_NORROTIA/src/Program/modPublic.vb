@@ -15,6 +15,11 @@ Public Module modPublic
             Key = New KeyValuePair(Of String, Integer)(year & "-" & (year + 1), year)
         End Sub
 
+        ' The year's id, as frm_SelectdelFyear reads it.
+        Public Function GetEntityID(ByVal index As Integer) As Object
+            Return Key.Value
+        End Function
+
         Public Overrides Function ToString() As String
             Return Key.Key
         End Function
