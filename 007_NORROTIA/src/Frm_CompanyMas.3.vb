@@ -299,6 +299,7 @@ Partial Public Class Frm_CompanyMas
             fn.Close()
             Dim w As New WaitCursor
             Dim dlgResult As DialogResult = MessageBox.Show(MessageConstants.Save_Confirmation, PubApplicationTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+            intBranchId = If(dlgResult = DialogResult.Yes, 1, 2)
             ' Branch 1 sets bMoreRecord before closing so the caller can read it after the form
             ' closes; 2 just closes; any other value leaves the form open.
             If intBranchId = 1 Then

@@ -89,7 +89,7 @@ Partial Class Frm_CompanyMas
     Private M_AppName As Object
     Private M_CompanyId As Object
     Friend NotInheritable Class MessageConstants
-        Public Shared Save_Confirmation As Object
+        Public Const Save_Confirmation As String = "Company saved. Do you want to create another company?"
     End Class
     Friend NotInheritable Class MsgReadDb
         ' Message texts by id are values the code hides: a plain stand-in that returns "".
