@@ -435,6 +435,11 @@ Public Class CompanyMaster
                 'Login Assessee
                 alist_Tables.Add(Login_Assessee_Table)
                 alist_TableNames.Add(Login_Assessee_Table)
+                ' The company list (frm_CompMasterList) reads the companies and the groups too.
+                alist_Tables.Add("*")
+                alist_TableNames.Add("CompanyMain")
+                alist_Tables.Add("*")
+                alist_TableNames.Add("GroupMaster")
 
                 sCmd.CommandType = CommandType.Text
 

@@ -99,6 +99,7 @@ Public Class LoginPWSetting_DALC
         Finally
             If (m_BrasatiaException.Message = DBConstants.DB_SUCCESS) Then
                 con.Commit()
+                bLoginPWInsertStatus = True
             Else
                 con.RollBack()
                 bLoginPWInsertStatus = False

@@ -42,7 +42,8 @@ Partial Class MdiMain
     Friend Function ENVSChkValidate() As Object
         Return Nothing
     End Function
-    Friend FirstCall As Object
+    ' The open type of the first password setting: a save closes the dialog (frm_LoginPWSetting).
+    Friend Const FirstCall As Short = 1
     Friend gbln63A As Boolean
     Friend gbln63AWOCBooks As Boolean
     ' The demo flag is the program's own (set by the registration check).
@@ -122,7 +123,8 @@ Partial Class MdiMain
     Friend Sub LoadCompanySettings()
     End Sub
     Friend Const One As Integer = 1
-    Friend OneOption As Boolean
+    ' A stored password setting lets the company list open (CheckPasswordSettings).
+    Friend Const OneOption As Boolean = True
     Friend Sub php()
     End Sub
     Friend Sub phq()

@@ -10,10 +10,10 @@ Public Class frm_LoginPWSetting
     ''' </summary>
     Private _OpenType As Integer
     ''' <summary>
-    ''' The row id written on save. It starts at 1 and can be replaced when SetLoginPWSetting finds
-    ''' a stored row.
+    ''' The row id written on save. It starts at 0 (a new row) and is replaced when SetLoginPWSetting
+    ''' finds a stored row.
     ''' </summary>
-    Private ID As Integer = 1
+    Private ID As Integer = 0
     ''' <summary>
     ''' This is set to True only after Insert succeeds, so the caller can read it once the dialog
     ''' closes. SendOption resets it to False.
@@ -101,7 +101,7 @@ Public Class frm_LoginPWSetting
         If ds IsNot Nothing Then
             If ds.Tables("LoginPWSetting") IsNot Nothing Then
                 If ds.Tables("LoginPWSetting").Rows.Count > 0 Then
-                    ID = EncryptionBase.Decrypt(ds.Tables("LoginPWSetting").Rows(0)("CreateDate"), "ENCRYPTION_KEY_PLACEHOLDER")
+                    ID = EncryptionBase.Decrypt(ds.Tables("LoginPWSetting").Rows(0)("Id"), "ENCRYPTION_KEY_PLACEHOLDER")
                     ' The stored value is decrypted before the comparison. A result of 1 checks
                     ' Apply, 0 checks Don't Use, and anything else checks neither.
                     If EncryptionBase.Decrypt(ds.Tables("LoginPWSetting").Rows(0)("PWSetting"), "ENCRYPTION_KEY_PLACEHOLDER") = 1 Then

@@ -5123,3 +5123,7 @@ CREATE TABLE [YearMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [fromdate] DATETIME
 );
+
+-- CompanyPeople
+-- The companies under the names the company list reads (frm_CompMasterList).
+CREATE VIEW [CompanyMain] AS SELECT id AS Id, id AS CompanyId, CompanyName, DisplayName AS UniqueName, NULL AS GroupId FROM comaster;

@@ -22,5 +22,23 @@ Namespace CompanyPeople
             Assert.Contains(Shown, Function(s) s.Contains("Company saved"))
             Assert.False(frm.Visible)
         End Sub
+
+        <Fact>
+        Public Sub FirstPasswordSettingIsSavedAndTheCompanyListShowsEveryCompany()
+            AddCompany("Beta Private Limited")
+            ' What MdiMain.CheckPasswordSettings does with no setting stored yet.
+            Dim frmSet As New frm_LoginPWSetting
+            frmSet.SendOption(1)
+            Open(frmSet)
+            Field(Of RadioButton)(frmSet, "rb_PWSettingNo").Checked = True
+            Field(Of Button)(frmSet, "btn_Save").PerformClick()
+            Assert.True(frmSet.IsSavedata)
+            Assert.Equal(1, Query("select * from LoginPWSetting").Rows.Count)
+            Dim list As New frm_CompMasterList
+            list.SendOption()
+            Open(list)
+            Dim names = Field(Of ListView)(list, "lst_CompMastList").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToList()
+            Assert.Equal({"Acme Private Limited", "Beta Private Limited"}, names)
+        End Sub
     End Class
 End Namespace
