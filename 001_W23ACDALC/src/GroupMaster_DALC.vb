@@ -232,6 +232,9 @@ Public Class GroupMaster_DALC
             If con.Open Then
 
                 sFreeFlow_Cmd = New OleDbCommand
+                ' The group master screen reads the groups as its first table, named GMaster.
+                alist.Add(DBConstants.DB_CMD_SELECTALL & " " & DatabaseSetup.tbGroupMaster)
+                tList.Add("GMaster")
                 Dim id2 As Integer = alist.Add(DBConstants.DB_CMD_SELECTALL & " " & DatabaseSetup.tbGroupMaster)
                 Dim id3 As Integer = tList.Add(DatabaseSetup.tbGroupMaster)
 

@@ -40,5 +40,23 @@ Namespace CompanyPeople
             Dim names = Field(Of ListView)(list, "lst_CompMastList").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToList()
             Assert.Equal({"Acme Private Limited", "Beta Private Limited"}, names)
         End Sub
+
+        <Fact>
+        Public Sub GroupSavedAtTheGroupMasterIsListedAndItsNameNotTakenTwice()
+            Dim frm As New frm_GroupMaster
+            frm.SendOption()
+            Open(frm)
+            Field(Of Control)(frm, "txt_GroupName").Text = "Sharma Group"
+            Field(Of ComboBox)(frm, "cmb_State").SelectedIndex = 1
+            Field(Of Button)(frm, "btnSave").PerformClick()
+            Dim list = Field(Of ListView)(frm, "lst_GrpMaster")
+            Assert.Equal("Sharma Group", list.Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+            Field(Of Control)(frm, "txt_GroupName").Text = "SHARMA GROUP"
+            Field(Of ComboBox)(frm, "cmb_State").SelectedIndex = 1
+            Field(Of Button)(frm, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.Contains("Already Exists"))
+            Assert.Equal(1, Query("select * from GroupMaster").Rows.Count)
+        End Sub
     End Class
 End Namespace
