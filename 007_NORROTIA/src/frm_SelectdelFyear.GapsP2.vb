@@ -4,7 +4,12 @@
 Partial Public Class frm_SelectdelFyear
     ' Stands for both the theme and the caption: Nothing gives the default theme and no caption.
     Private ReadOnly Var_c As Object = Nothing
-    Private Const Var_sUserID1 As Integer = 0
+    ' The company whose year is deleted: the company worked on.
+    Private ReadOnly Property Var_sUserID1 As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
 
     ''' <summary>The financial years (named by their first year, as the year screen lists them),
     ''' newest first; a year's id is the year itself, as DeleteExcelTemplete takes it.</summary>

@@ -58,5 +58,18 @@ Namespace CompanyPeople
             Assert.Contains(Shown, Function(s) s.Contains("Already Exists"))
             Assert.Equal(1, Query("select * from GroupMaster").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub DeletingAYearRemovesTheCompanysDataOfThatYear()
+            Query("insert into Form_AOC4 (AocFyear) values ('2020')")
+            Query("insert into Form_AOC4 (AocFyear) values ('2021')")
+            Dim frm As New frm_SelectdelFyear
+            frm.SendOption()
+            Open(frm)
+            Dim cmb = Field(Of ComboBox)(frm, "cmb_fyear")
+            cmb.SelectedIndex = cmb.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = "2020-2021")
+            Field(Of Button)(frm, "btn_ok").PerformClick()
+            Assert.Equal({"2021"}, Query("select AocFyear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        End Sub
     End Class
 End Namespace
