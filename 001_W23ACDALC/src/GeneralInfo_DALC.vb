@@ -360,10 +360,10 @@ Public Class GeneralInfo_DALC
         Try
             If ConnClass.Open() Then
                 Dcmd = New OleDbCommand
-                ' FYear is wrapped in quotes, so Fyear is compared as text: 2 becomes Fyear ='2'.
+                ' The form type is stored in FlagC1 (GeneralInfo_BLL's writers). FYear is wrapped in quotes, so Fyear is compared as text: 2 becomes Fyear ='2'.
                 ' Single quotes in _frmtype are doubled, so A'B is sent as 'A''B' and stays inside
                 ' the literal.
-                arrTables.Add("Select * from tblGeneralInfo where Fyear ='" & FYear & "' and _frmtype='" & Replace(_frmtype, "'", "''") & "'")
+                arrTables.Add("Select * from tblGeneralInfo where Fyear ='" & FYear & "' and FlagC1='" & Replace(_frmtype, "'", "''") & "'")
                 ' Names are added in step with the queries, one per query; the name is how a
                 ' result table is found later, as GetDataFyearDate does with
                 ' Tables("tblGeneralInfo").
@@ -400,7 +400,7 @@ Public Class GeneralInfo_DALC
                     Dcmd.CommandType = CommandType.Text
                     ' Uses the same filter and quoting as GetData, so it deletes exactly the rows
                     ' GetData would return.
-                    Dcmd.CommandText = "Delete from tblGeneralInfo where Fyear ='" & FYear & "' and _frmtype='" & Replace(_frmtype, "'", "''") & "'"
+                    Dcmd.CommandText = "Delete from tblGeneralInfo where Fyear ='" & FYear & "' and FlagC1='" & Replace(_frmtype, "'", "''") & "'"
                     If ConnClass.ExecuteNonQuery(Dcmd) > 0 Then
                         flg = True
                     Else

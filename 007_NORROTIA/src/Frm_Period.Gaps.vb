@@ -10,7 +10,8 @@ Partial Class Frm_Period
     Friend Const ID As String = "ID"
     Friend Const Data As String = "Data"
     Friend Const NumberField As String = ""
-    Friend Const ReportData As String = ""
-    Friend Const txt_117 As String = ""
-    Friend Const txt_118 As String = ""
+    ' The table GeneralInfo_BLL.GetData returns, and the filter on a label's element name (its Tag).
+    Friend Const ReportData As String = "tblGeneralInfo"
+    Friend Const txt_117 As String = "Elementname='"
+    Friend Const txt_118 As String = "'"
 End Class

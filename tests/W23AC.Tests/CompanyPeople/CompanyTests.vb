@@ -71,5 +71,24 @@ Namespace CompanyPeople
             Field(Of Button)(frm, "btn_ok").PerformClick()
             Assert.Equal({"2021"}, Query("select AocFyear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
         End Sub
+
+        <Fact>
+        Public Sub PeriodSavedComesBackOnReopenAndASecondSaveUpdatesIt()
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            For round As Integer = 1 To 2
+                Dim frm As New Frm_Period
+                frm.SendOption("Period")
+                Open(frm)
+                If round = 2 Then
+                    Assert.Equal(New Date(2023, 4, 1), Field(Of DateTimePicker)(frm, "dt_finyearPeriodFRom").Value.Date)
+                    Assert.Equal(New Date(2024, 3, 31), Field(Of DateTimePicker)(frm, "dt_finyearPeriodTo").Value.Date)
+                End If
+                Field(Of DateTimePicker)(frm, "dt_finyearPeriodFRom").Value = New Date(2023, 4, 1)
+                Field(Of DateTimePicker)(frm, "dt_finyearPeriodTo").Value = New Date(2024, 3, 31)
+                Field(Of Button)(frm, "btn_Save").PerformClick()
+                Assert.False(frm.Visible)
+            Next
+            Assert.Equal(2, Query("select * from tblGeneralInfo").Rows.Count)
+        End Sub
     End Class
 End Namespace
