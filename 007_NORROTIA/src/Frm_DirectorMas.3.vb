@@ -38,17 +38,20 @@ Partial Public Class Frm_DirectorMas
     ''' AddDirectorAddress. A single Insert call then writes both using dbconstr, so each staging
     ''' call must come after the assignments it collects.
     ''' </summary>
-    Private Sub SaveMasterData() Handles btn_SaveDir.Click
+    Private Sub SaveMasterData() Handles btn_SaveDir.Click, Btngenerate.Click
         BrasatiaEx = BrasatiaException.BrasatiaException.getNewObject
         oDirMaster = New W23ACBLL.DirectorMaster
+        oFrmWait = New frm_wait
+        oFrmWait.Show()
 
-        oDirMaster.Data_DirectMaster.DIN = txt_DINNo.Text ' SAVE DIRECTOR DETAILS
-        oDirMaster.Data_DirectMaster.FName = txt_FName.Text ' SAVE DIRECTOR DETAILS
-        oDirMaster.Data_DirectMaster.MName = txt_MName.Text
-        oDirMaster.Data_DirectMaster.LName = txt_LName.Text
+        ' The fields placed on the screen: DIN/PAN, the name of the declaration group, PAN, passport.
+        oDirMaster.Data_DirectMaster.DIN = wct_Din.Text ' SAVE DIRECTOR DETAILS
+        oDirMaster.Data_DirectMaster.FName = txt_DFirstName.Text ' SAVE DIRECTOR DETAILS
+        oDirMaster.Data_DirectMaster.MName = txt_DMiddleName.Text
+        oDirMaster.Data_DirectMaster.LName = txt_DeclarationLstName.Text
         oDirMaster.Data_DirectMaster.DesignationID = CInt(cmb_Title.SelectedValue)
-        oDirMaster.Data_DirectMaster.PAN = txt_PAN.Text
-        oDirMaster.Data_DirectMaster.PassPortNo = txt_PassPortNo.Text
+        oDirMaster.Data_DirectMaster.PAN = txt_Pan.Text
+        oDirMaster.Data_DirectMaster.PassPortNo = txt_DirectorPassportno.Text
         ' The birth date is taken from the picker's value whether or not the picker is checked.
         oDirMaster.Data_DirectMaster.DOB = WebControlCS.UtilHelper.DateToNumber(DtpDOB.Value())
 
@@ -110,8 +113,8 @@ Partial Public Class Frm_DirectorMas
         oDirMaster.AddDirectorList()
 
 
-        oDirMaster.Data_AddressD.Line1 = txt_Add1.Text
-        oDirMaster.Data_AddressD.Line2 = txt_Add2.Text
+        oDirMaster.Data_AddressD.Line1 = txt_Address1.Text
+        oDirMaster.Data_AddressD.Line2 = txt_Address2.Text
         oDirMaster.Data_AddressD.City = txt_City.Text
         oDirMaster.Data_AddressD.email = txt_Email.Text
         oDirMaster.Data_AddressD.Pin = txt_Pin.Text
@@ -186,7 +189,7 @@ Partial Public Class Frm_DirectorMas
         If dsdirector.Tables(CS_Table_dirMaster) IsNot Nothing Then
             ' For an empty table the bounds are 0 to -1, so no rows are added.
             For I = 0 To dsdirector.Tables(CS_Table_dirMaster).Rows.Count - 1
-                objitem = lvwDetails.Items.Add(CType(dsdirector.Tables(CS_Table_dirMaster).Rows(I)("DIRID"), String))
+                objitem = lvwDetails.Items.Add(CType(dsdirector.Tables(CS_Table_dirMaster).Rows(I)("ID"), String))
                 objitem.SubItems.Add(CStr(dsdirector.Tables(CS_Table_dirMaster).Rows(I)(CS_Table_DirMaster_Field_DINNO)))
                 objitem.SubItems.Add(CStr(dsdirector.Tables(CS_Table_dirMaster).Rows(I)(CS_Table_DirMaster_Field_PAN)))
                 objitem.SubItems.Add(CStr(dsdirector.Tables(CS_Table_dirMaster).Rows(I)(CS_Table_DirmMster_Field_FName)))
@@ -200,7 +203,8 @@ Partial Public Class Frm_DirectorMas
         For Each lvwi In lvwDetails.Items
             ' Val returns 0 for text that does not start with a number, so such rows take the
             ' black foreground branch.
-            If Val(lvwi.SubItems(6).Text) > 0 Then
+            ' The rows fill five columns: without a seventh, a row takes the black foreground branch.
+            If lvwi.SubItems.Count > 6 AndAlso Val(lvwi.SubItems(6).Text) > 0 Then
                 lvwi.BackColor = Color.Red
             Else
                 lvwi.ForeColor = Color.Black
@@ -246,14 +250,14 @@ Partial Public Class Frm_DirectorMas
 
         cmb_Title.SelectedIndex = -1
 
-        ' Unlike the combos below, this line has no item-count check, so Cmb_Gender must already
-        ' hold items.
-        Cmb_Gender.SelectedIndex = 0
+        ' No list fills Cmb_Gender (the screen shows gender as radio buttons): like the combos below,
+        ' it goes back to its first entry only when it holds items.
+        If Cmb_Gender.Items.Count > 0 Then Cmb_Gender.SelectedIndex = 0
         ' Each date picker is set to today's date first and then unchecked below, so
         ' SaveMasterData treats the resignation and appointment dates as not given.
-        DtpDOB.Text = Date.Now.Date
-        DtpDtResignation.Text = Date.Now.Date
-        DtpDtApp.Text = Date.Now.Date
+        DtpDOB.Value = Date.Now.Date
+        DtpDtResignation.Value = Date.Now.Date
+        DtpDtApp.Value = Date.Now.Date
         DtpDtApp.Checked = False
         DtpDOB.Checked = False
         DtpDtResignation.Checked = False

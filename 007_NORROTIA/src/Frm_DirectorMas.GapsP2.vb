@@ -4,14 +4,20 @@
 Partial Public Class Frm_DirectorMas
     Private Const ConstCountryIndia As Integer = 0
     Private Const ConstWithoutStateID As String = ""
-    Private Const dbconstr As String = ""
+    ' The company whose directors are saved and listed: the company worked on.
+    Private ReadOnly Property dbconstr As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const mgsSavedSuccesMessage As String = ""
     Private Const glStrTitle As String = ""
-    Private Const CS_Table_dirMaster As String = ""
-    Private Const CS_Table_DirMaster_Field_DINNO As String = ""
-    Private Const CS_Table_DirMaster_Field_PAN As String = ""
-    Private Const CS_Table_DirmMster_Field_FName As String = ""
-    Private Const CS_Table_DirmMster_Field_LName As String = ""
+    ' The table and columns DirectorMaster.GetDirectorList returns.
+    Private Const CS_Table_dirMaster As String = "DirectorMast"
+    Private Const CS_Table_DirMaster_Field_DINNO As String = "DIN"
+    Private Const CS_Table_DirMaster_Field_PAN As String = "PAN"
+    Private Const CS_Table_DirmMster_Field_FName As String = "FName"
+    Private Const CS_Table_DirmMster_Field_LName As String = "LName"
     Private Const ConstDateNull As String = ""
     Private Const AA As String = ""
     Private Const M48_STR03 As String = ""

@@ -76,6 +76,11 @@ Namespace CompanyPeople
             Return DirectCast(form.Controls.Find(name, True)(0), T)
         End Function
 
+        ' A control the form holds under a field name but gives no Name.
+        Protected Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
+            Return DirectCast(form.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(form), T)
+        End Function
+
         Protected Shared Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
             Return target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(target, args)
         End Function
