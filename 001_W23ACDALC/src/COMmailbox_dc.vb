@@ -337,7 +337,8 @@ Public Class ComDetailMaster
         Try
             If CONVO23ACDB.Open = True Then
                 com = New OleDbCommand
-                query.Add("subCompnayName")
+                ' Every column: MdiMain.GetCin reads the company's CIN from it.
+                query.Add("*")
                 tbl.Add("tblCompanyMaster")
                 com.CommandType = CommandType.Text
                 ds_Query = CONVO23ACDB.GetDataSet(com, query, tbl)

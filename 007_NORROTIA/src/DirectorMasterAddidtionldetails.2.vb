@@ -339,7 +339,7 @@ Partial Public Class DirectorMasterAddidtionldetails
     ''' painted through DoEvents before the slow save starts. iDetailId then decides between add and
     ''' update.
     ''' </summary>
-    Private Sub btnSAVE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLastSAVE.Click
+    Private Sub btnSAVE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLastSAVE.Click, btnSave.Click
 
         If iMasterId > 0 Then
             If Validvarid() = True Then

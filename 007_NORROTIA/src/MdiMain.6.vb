@@ -141,8 +141,8 @@ Partial Public Class MdiMain
         dtCompInfo = objComp.GetNoOfSubComp(strBELocation)
         objComp = Nothing
         If (dtCompInfo IsNot Nothing) Then
-            If (dtCompInfo.Tables("Tbl_Main").Rows.Count > 0) Then
-                strCin = CheckNull(dtCompInfo.Tables("Tbl_Main").Rows(0)("AUDT_CIN"), "").ToString.Trim
+            If (dtCompInfo.Tables("tblCompanyMaster").Rows.Count > 0) Then
+                strCin = CheckNull(dtCompInfo.Tables("tblCompanyMaster").Rows(0)("CompanyCIN"), "").ToString.Trim
             End If
         End If
         dtCompInfo = Nothing

@@ -148,7 +148,11 @@ Partial Class MdiMain
     Friend Const rstrAddFirmDetail As String = ""
     Friend Const rstrAddFirmDetailMap As String = ""
     Friend Const rstrCheckSubComp As String = ""
-    Friend strBELocation As Object
+    Friend ReadOnly Property strBELocation As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Const strMaxServerPath As String = ""
     Friend Const table_transfer As String = "Applicantmasterid"
     Friend Const tbldesigMaster As String = ""

@@ -21,5 +21,16 @@ Namespace CompanyPeople
             Assert.Equal({"01234567", "Ravi", "Sharma", "ABCDE1234F"}, row.ItemArray.Select(Function(v) CStr(v)))
             Assert.Equal("Ravi", Member(Of ListView)(frm, "lvwDetails").Items(0).SubItems(3).Text)
         End Sub
+
+        <Fact>
+        Public Sub DirectorListOpensWithTheCompanysCin()
+            Query("update tblCompanyMaster set CompanyCIN = 'U12345MH2020PTC123456'")
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            Invoke(main, "DirectorSpecificToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+            Dim list = main.MdiChildren.OfType(Of FrmDirectorList)().Single()
+            UnderTest.Add(list)
+            Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
+        End Sub
     End Class
 End Namespace
