@@ -19,18 +19,25 @@ Partial Class Frmregdir
         Public Const GETFlageVal As Integer = 0
         Public Const GetCin As String = ""
     End Class
+    ' A stored or grid value as text; the default (the second argument, else "" for text and "0"
+    ' for numbers) when it is Nothing, DBNull or blank.
     Friend NotInheritable Class ReadData
+        Private Shared Function Read(ByVal args() As Object, ByVal fallback As String) As String
+            Dim def As String = If(args.Length > 1, CStr(args(1)), fallback)
+            If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) OrElse args(0).ToString.Trim = "" Then Return def
+            Return args(0).ToString
+        End Function
         Public Shared Function gSingle(ParamArray args() As Object) As String
-            Return ""
+            Return Read(args, "0")
         End Function
         Public Shared Function gdecimalVal(ParamArray args() As Object) As String
-            Return ""
+            Return Read(args, "0")
         End Function
         Public Shared Function givalue(ParamArray args() As Object) As String
-            Return ""
+            Return Read(args, "0")
         End Function
         Public Shared Function gstring(ParamArray args() As Object) As String
-            Return ""
+            Return Read(args, "")
         End Function
     End Class
 End Class
