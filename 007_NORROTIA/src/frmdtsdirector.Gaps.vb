@@ -2,13 +2,19 @@
 Partial Class frmdtsdirector
     Friend gWebVarApplTitle As Object
     Friend NODATA As Object
-    Friend FORMSFLAGID As Object
-    Friend gCompId As Object
-    Friend FORMSINDX As Object
-    Friend FORMSVERSIONNO As Object
+    ' The directors' table GetFrom_dirlist returns, its designation and id columns, and the company worked on.
+    Friend Const FORMSFLAGID As String = "DesignationID"
+    Friend ReadOnly Property gCompId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Friend Const FORMSINDX As String = "DirectorMas"
+    Friend Const FORMSVERSIONNO As String = "ID"
     Friend AMNDDIRECEASEDNO As Object
     Friend drNo1 As Object
     Friend FORMSNAMEENG3 As Object
     Friend YY As Object
-    Friend REPORTTYPES20 As Object
+    ' The designation text a listed director's designation holds (lower case, as compared).
+    Friend Const REPORTTYPES20 As String = "director"
 End Class

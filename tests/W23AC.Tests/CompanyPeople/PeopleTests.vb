@@ -32,5 +32,13 @@ Namespace CompanyPeople
             UnderTest.Add(list)
             Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
         End Sub
+
+        <Fact>
+        Public Sub DirectorDetailsOpenAsTheLauncherOpensThem()
+            Dim frm As New frmdtsdirector
+            frm.sendoption()
+            Open(frm)
+            Assert.True(frm.Visible)
+        End Sub
     End Class
 End Namespace
