@@ -79,7 +79,7 @@ Public Class GenXML23ACA_DALC
                     For Each genEntity In alist_ValueAddtion
                         If genEntity.Id = 0 Then
                             cmd = New OleDbCommand
-                            If DatabaseSetup.GetInsertQuery(genEntity, cmd, "") = True Then
+                            If DatabaseSetup.GetInsertQuery(genEntity, cmd, genEntity.GetTableName) = True Then
                                 ' A single affected row is enough for success. Because each
                                 ' record overwrites Message, a failure must stop the loop at
                                 ' once so that a later success cannot mask it.
@@ -94,7 +94,7 @@ Public Class GenXML23ACA_DALC
                             End If
                         Else
                             cmd = New OleDbCommand
-                            If DatabaseSetup.GetUpdateQuery(genEntity, cmd, "") = True Then
+                            If DatabaseSetup.GetUpdateQuery(genEntity, cmd, genEntity.GetTableName) = True Then
                                 If con.ExecuteNonQuery(cmd) > 0 Then
                                     wex.Message = "CommitTransaction"
                                 Else
@@ -159,16 +159,10 @@ Public Class GenXML23ACA_DALC
                 ' param and datacolumn are filled in step, so the entry at each index of one
                 ' list belongs with the same index of the other; how each pair becomes a query
                 ' is up to ConClass.GetDataSet.
-                param.Add("FYear=" & FYear)
-                datacolumn.Add("")
-
-                ' Limits villages to those referenced by a col_task row of the same fy; here
-                ' fy is compared with a quoted value.
-                param.Add(String.Concat(" village_id in(select vl_village from col_task where fy='", FYear, "')"))
-                datacolumn.Add("*")
-
-                param.Add("temp>='2'")
-                datacolumn.Add("VLCSOWE")
+                ' The year's rows under the name the screen reads, their Id also as _id.
+                cmd.Parameters.Add(New OleDbParameter("FYear", FYear))
+                param.Add("select GenXML23ACA.*, Id as _id from GenXML23ACA where FYear = ?")
+                datacolumn.Add("generateXML23ACA")
 
                 cmd.CommandType = CommandType.Text
 

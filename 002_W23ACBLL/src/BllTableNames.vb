@@ -42,8 +42,8 @@ End Class
 
 Partial Public Class XmlStructureMas_BLL
     Public Const Table As String = "ProductService"
-    Public Const reference_tag As String = "reference_tag"
-    Public Const Product_Desc As String = "Product_Desc"
+    Public Const reference_tag As String = "ProductServiceCode"
+    Public Const Product_Desc As String = "ProductServiceDesc"
 End Class
 
 Partial Public Class AuditorMaster

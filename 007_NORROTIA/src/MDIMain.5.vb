@@ -346,7 +346,7 @@ Partial Public Class MdiMain
 
     ''' <summary>
     ''' Three gates must pass in order: Fnavoidinggeneratexml must return True for csGenerateXml,
-    ''' validatedata loads fresh data, and CheckfirmDetails must return True. Only then is the
+    ''' validatedata loads fresh data, and CheckfirmDetails must find nothing to warn about. Only then is the
     ''' generation window created or focused.
     ''' </summary>
     Private Sub GenerateXMLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateXMLToolStripMenuItem.Click
@@ -355,7 +355,7 @@ Partial Public Class MdiMain
                 ' This must come before CheckfirmDetails, which reads only the WarningData and
                 ' DSdesigmaster fields that validatedata fills.
                 validatedata()
-                If CheckfirmDetails() Then
+                If Not CheckfirmDetails() Then
                     If FrmGenerateXml Is Nothing Then
                         FrmGenerateXml = New frm_GenerateXml
                         FrmGenerateXml.MdiParent = Me

@@ -17,7 +17,10 @@ Partial Class MdiMain
     Public Sub CheckForUpdate()
         If Not __n988af319139bfea146ca2abd.IsBusy Then __n988af319139bfea146ca2abd.RunWorkerAsync()
     End Sub
-    Public Function ChkValue(ByVal arg1 As Object) As Boolean
+    ' True when the form's XML may be made: a company is worked on and its year chosen; else says why.
+    Public Function ChkValue(ByVal formCode As Object) As Boolean
+        If CLSCompny.c_CompId > 0 AndAlso FinYear > 0 Then Return Fnavoidinggeneratexml(formCode)
+        MessageBox.Show("Open a company and choose its financial year before making the " & CStr(formCode) & " XML.", M_APP_NAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Return False
     End Function
     ' The company worked on.
@@ -142,15 +145,16 @@ Partial Class MdiMain
     Friend Sub PrintToCrystalReport()
     End Sub
     Friend ReadURL As Object
-    Friend Const rstrAdddesigmaster As String = ""
-    Friend Const rstrAddFirmDetail As String = ""
-    Friend Const rstrAddFirmDetailMap As String = ""
+    Friend Const rstrAdddesigmaster As String = "Add the designations first (designation master)."
+    Friend Const rstrAddFirmDetail As String = "Add the auditor firm's details first."
+    Friend Const rstrAddFirmDetailMap As String = "Map the auditor firm to the company first."
     Friend Const rstrCheckSubComp As String = ""
     Friend strBELocation As Object
     Friend Const strMaxServerPath As String = ""
     Friend Const table_transfer As String = "Applicantmasterid"
-    Friend Const tbldesigMaster As String = ""
-    Friend Const tblFirmMaster As String = ""
+    ' The tables validatedata loads: the designation master and the auditor firms of the company.
+    Friend Const tbldesigMaster As String = "DesignationMas"
+    Friend Const tblFirmMaster As String = "AuditorName"
     Friend Const Two As Integer = 2
     Friend NotInheritable Class W23AC_CommonConst
         Public Const TaggingLogtoXbrlPath As Integer = 2

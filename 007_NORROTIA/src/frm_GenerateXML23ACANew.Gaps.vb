@@ -4,8 +4,12 @@
 Partial Class frm_GenerateXML23ACANew
     Friend NotInheritable Class webtelutility
         Public NotInheritable Class ClsGen
-            Public Shared Function Convert_e_object_to_string(ParamArray args() As Object) As Object
-                Return If(args.Length > 0, args(0), Nothing)
+            ' A cell's value as text ("" for Nothing/DBNull), or as a Double ("D") or Decimal ("N").
+            Public Shared Function Convert_e_object_to_string(ByVal value As Object, Optional ByVal kind As String = "S") As Object
+                Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
+                If kind = W23ACBLL.DataBluePrint.convert_e_object_to_Double Then Return If(IsNumeric(text), CDbl(text), 0.0)
+                If kind = W23ACBLL.DataBluePrint.convert_e_object_to_decimal Then Return If(IsNumeric(text), CDec(text), 0D)
+                Return text
             End Function
         End Class
     End Class

@@ -289,6 +289,7 @@ Public Class frm_GenerateXML23ACANew
         Dim count_code As Integer
 
         For count_code = W23ACBLL.DataBluePrint.conwebtel_Dateblueprint_recordinitialindex To gdv_23ACA.Rows.Count - W23ACBLL.DataBluePrint.conwebtel_Dateblueprint_forindexvalue
+            If gdv_23ACA.Rows(count_code).IsNewRow Then Continue For
             With GenXML23ACA_BLL
                 ' Cell 8 carries the stored _id. Imported and newly typed rows have 0 or an empty
                 ' value here.
@@ -348,6 +349,7 @@ Public Class frm_GenerateXML23ACANew
         Dim count_dtl_cont As Integer
         ' loop all the dtl table row vise until any error msg
         For count_dtl_cont = W23ACBLL.DataBluePrint.Num_zero To gdv_23ACA.Rows.Count - W23ACBLL.DataBluePrint.Num_one
+            If gdv_23ACA.Rows(count_dtl_cont).IsNewRow Then Continue For
             If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(0).Value).Trim.Length <> W23ACBLL.DataBluePrint.Num_zero Then
 
 
@@ -365,7 +367,7 @@ Public Class frm_GenerateXML23ACANew
 
 
             End If
-            If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(0).Value).Trim.Length <> W23ACBLL.DataBluePrint.Num_zero Then
+            If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(0).Value).Trim.Length = W23ACBLL.DataBluePrint.Num_zero Then
 
                 gdv_23ACA.Rows(count_dtl_cont).Cells(0).Selected = True
 
@@ -374,15 +376,13 @@ Public Class frm_GenerateXML23ACANew
                 Exit Function
             End If
 
-            If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(4).Value).Trim.Length <> W23ACBLL.DataBluePrint.Num_zero Then
-                ' Takes the first Const_Num_four characters of column 4. The text there must be at
-                ' least that long, because Substring raises otherwise and nothing in this function
-                ' catches it.
-                Dim code_of_hghst_perd As String = webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(4).Value).ToString.Substring(W23ACBLL.DataBluePrint.Const_Num_zero, W23ACBLL.DataBluePrint.Const_Num_four)
-                If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(6).Value).Trim.Length <> W23ACBLL.DataBluePrint.Num_zero Then
-                    ' Runs only when column 6 is non-empty. Its whole text must equal that prefix
-                    ' of column 4, or the classification mismatch message is shown.
-                    If code_of_hghst_perd <> webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(6).Value, W23ACBLL.DataBluePrint.convert_e_object_to_string).ToString Then
+            If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(5).Value).Trim.Length >= W23ACBLL.DataBluePrint.Const_Num_four Then
+                ' Takes the first Const_Num_four characters of the classification code (column 5).
+                Dim code_of_hghst_perd As String = webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(5).Value).Trim.Substring(W23ACBLL.DataBluePrint.Const_Num_zero, W23ACBLL.DataBluePrint.Const_Num_four)
+                If webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(0).Value).Trim.Length <> W23ACBLL.DataBluePrint.Num_zero Then
+                    ' The product / service code (column 0) must equal that prefix, or the
+                    ' classification mismatch message is shown.
+                    If code_of_hghst_perd <> webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(count_dtl_cont).Cells(0).Value, W23ACBLL.DataBluePrint.convert_e_object_to_string).Trim Then
                         gdv_23ACA.Rows(count_dtl_cont).Cells(5).Selected = True
 
                         MessageBox.Show("Classification code does not match the product / service code.", w23ACEntity.AssessmentYear.Caption_Msg, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -100,6 +100,7 @@ Public Class frm_multi_import
 
         Dim blnImported As Boolean = False
         For Each lsvItem In lvw_files.CheckedItems
+            m_filePath = CleanStr(lsvItem.SubItems(3).Text)
             ' Only a checked row whose cleaned fourth column equals m_filePath is loaded and
             ' imported; every other checked row is marked Failed in red.
             If CleanStr(lsvItem.SubItems(3).Text) = m_filePath Then
