@@ -840,6 +840,10 @@ Public Class CompanyMaster
                 ' The table name is added as a boxed Integer, not a String, so the Assessee
                 ' DataTable is named by the company id's digits.
                 alist_TableNames.Add(ilOrgId)
+                ' The company's CIN joins the same table, under the name the importers search.
+                sCmd.Parameters.Add(New OleDbParameter("Id", ilOrgId))
+                alist_Tables.Add("select CompanyCIN as tnm_CompanyCIN from tblCompanyMaster where Id = ?")
+                alist_TableNames.Add(ilOrgId)
 
                 sCmd.CommandType = CommandType.Text
                 dsGetData = objConnect.GetDataSet(sCmd, alist_Tables, alist_TableNames)

@@ -711,7 +711,7 @@ Public Class ClsImportMGT7
         Dim foundId As Integer = dv.aavc.aaak
         If dsCompanyDetails IsNot Nothing Then
             For Each Dt As DataTable In dsCompanyDetails.Tables
-                If Dt.TableName <> "BalanceSheet" Then
+                If Dt.TableName <> "BalanceSheet" AndAlso Dt.Columns.Contains("tnm_CompanyCIN") Then
                     Dim rows() As DataRow = Dt.Select("tnm_CompanyCIN='" & CIN & "'")
                     If rows.Length > 0 Then
                         foundId = Dt.TableName

@@ -181,7 +181,6 @@ Public Class ExecuteHttpRequest
         Using sr As Object = New StreamReader(m_stream)
             resp = sr.ReadToEnd()
             Dim get1 = sr.ReadToEnd()
-            Dim htm = sr.ReadToEnd(True)
 
         End Using
         Return resp

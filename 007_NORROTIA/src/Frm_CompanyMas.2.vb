@@ -136,6 +136,8 @@ Partial Public Class Frm_CompanyMas
     ''' <summary>
     ''' Fetches company details for txtCINNo and copies them onto the form.
     ''' </summary>
+    ' The wait window of the prefill (its own, not the program's default instance).
+    Private frm_wait As frm_wait
     Private Sub GetFromCIN()
         Dim _Authcapital As Object, _Noofmember As Object
         frm_wait = New frm_wait

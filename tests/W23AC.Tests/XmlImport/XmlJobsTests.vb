@@ -119,5 +119,58 @@ Namespace XmlImport
             Assert.Equal(1500.0, CDbl(saved.Rows(0)("Turnover_Pro_service_Cat")))
             Assert.Equal("84713010", grid.Rows(0).Cells(5).Value)
         End Sub
+
+        ' A file of this folder (fixtures ship beside the tests, not with the program).
+        Private Shared Function Fixture(ByVal name As String) As String
+            Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            Do Until File.Exists(Path.Combine(dir.FullName, "XmlImport", name))
+                dir = dir.Parent
+            Loop
+            Return Path.Combine(dir.FullName, "XmlImport", name)
+        End Function
+
+        <Fact>
+        Public Sub PrefillFillsTheCompanyMasterFromTheMcaHost()
+            ' The prefill host, on this machine by the McaHost setting, answers every request with the fixture.
+            Dim port As Integer
+            Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
+            probe.Start() : port = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port : probe.Stop()
+            Dim host As New Global.System.Net.HttpListener
+            host.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            host.Start()
+            Dim answer As Byte() = File.ReadAllBytes(Fixture("McaPrefillAnswer.html"))
+            Dim requests As New List(Of String)
+            Dim server As New Threading.Thread(Sub()
+                                                   Try
+                                                       Do
+                                                           Dim ctx = host.GetContext()
+                                                           requests.Add(New StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           ctx.Response.OutputStream.Write(answer, 0, answer.Length)
+                                                           ctx.Response.Close()
+                                                       Loop
+                                                   Catch ex As Exception
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            Dim oldHost = NORROTIA.My.MySettings.Default("McaHost")
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
+            Try
+                Dim frm As New Frm_CompanyMas
+                m_UnderTest.Add(frm)
+                frm.SendOption(0, False)
+                frm.Show()
+                Pump(300)
+                Field(Of TextBox)(frm, "txtCINNo").Text = "U72200MH2009PTC191234"
+                Field(Of Button)(frm, "btnPreFill").PerformClick()
+                Pump(300)
+                Assert.Equal("companyID=U72200MH2009PTC191234", requests.Single())
+                Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
+                Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
+                Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
+            Finally
+                NORROTIA.My.MySettings.Default("McaHost") = oldHost
+                host.Close()
+            End Try
+        End Sub
     End Class
 End Namespace
