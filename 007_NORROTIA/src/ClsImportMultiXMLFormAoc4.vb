@@ -91,9 +91,9 @@ Public Class ClsImportMultiXMLFormAoc4
 
 
             If allSuccess Then
-                ' The success message depends only on the importer's result text containing "There
-                ' is no error"; any other text ends silently here.
-                If result IsNot Nothing AndAlso result.Contains("There is no error") Then
+                ' The success message depends only on the importer's result text saying success
+                ' (each importer words it its own way); any other text ends silently here.
+                If result IsNot Nothing AndAlso result.IndexOf("success", StringComparison.OrdinalIgnoreCase) >= 0 Then
                     MessageBox.Show("Successfully imported", messageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If

@@ -136,7 +136,7 @@ Public Class frm_multi_import
                 ' Tested in order, so a message containing "Success" is green even if it also
                 ' holds another phrase; only the last branch sets the status to Failed, the others
                 ' leave "Scanning".
-                If m_result.Contains("Success") Then
+                If m_result.IndexOf("success", StringComparison.OrdinalIgnoreCase) >= 0 Then
                     blnImported = True
                     lsvItem.BackColor = Color.LightGreen
                 ElseIf m_result.Contains("Same Period File") Then

@@ -46,6 +46,8 @@ Namespace XmlImport
             For Each f As Form In m_UnderTest
                 If Not f.IsDisposed Then f.Close()
             Next
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1"
+            If m_Host IsNot Nothing Then m_Host.Close()
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
@@ -129,22 +131,23 @@ Namespace XmlImport
             Return Path.Combine(dir.FullName, "XmlImport", name)
         End Function
 
-        <Fact>
-        Public Sub PrefillFillsTheCompanyMasterFromTheMcaHost()
-            ' The prefill host, on this machine by the McaHost setting, answers every request with the fixture.
-            Dim port As Integer
+        ' The prefill host, on this machine by the McaHost setting, answers every request with the fixture.
+        Private m_Host As Global.System.Net.HttpListener
+        Private ReadOnly m_Requests As New List(Of String)
+        Private Sub StartMcaHost()
             Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
-            probe.Start() : port = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port : probe.Stop()
-            Dim host As New Global.System.Net.HttpListener
-            host.Prefixes.Add("http://127.0.0.1:" & port & "/")
-            host.Start()
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port
+            probe.Stop()
+            m_Host = New Global.System.Net.HttpListener
+            m_Host.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            m_Host.Start()
             Dim answer As Byte() = File.ReadAllBytes(Fixture("McaPrefillAnswer.html"))
-            Dim requests As New List(Of String)
             Dim server As New Threading.Thread(Sub()
                                                    Try
                                                        Do
-                                                           Dim ctx = host.GetContext()
-                                                           requests.Add(New StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           Dim ctx = m_Host.GetContext()
+                                                           m_Requests.Add(New StreamReader(ctx.Request.InputStream).ReadToEnd())
                                                            ctx.Response.OutputStream.Write(answer, 0, answer.Length)
                                                            ctx.Response.Close()
                                                        Loop
@@ -152,25 +155,52 @@ Namespace XmlImport
                                                    End Try
                                                End Sub) With {.IsBackground = True}
             server.Start()
-            Dim oldHost = NORROTIA.My.MySettings.Default("McaHost")
             NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
-            Try
-                Dim frm As New Frm_CompanyMas
-                m_UnderTest.Add(frm)
-                frm.SendOption(0, False)
-                frm.Show()
-                Pump(300)
-                Field(Of TextBox)(frm, "txtCINNo").Text = "U72200MH2009PTC191234"
-                Field(Of Button)(frm, "btnPreFill").PerformClick()
-                Pump(300)
-                Assert.Equal("companyID=U72200MH2009PTC191234", requests.Single())
-                Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
-                Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
-                Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
-            Finally
-                NORROTIA.My.MySettings.Default("McaHost") = oldHost
-                host.Close()
-            End Try
+        End Sub
+
+        <Fact>
+        Public Sub PrefillFillsTheCompanyMasterFromTheMcaHost()
+            StartMcaHost()
+            Dim frm As New Frm_CompanyMas
+            m_UnderTest.Add(frm)
+            frm.SendOption(0, False)
+            frm.Show()
+            Pump(300)
+            Field(Of TextBox)(frm, "txtCINNo").Text = "U72200MH2009PTC191234"
+            Field(Of Button)(frm, "btnPreFill").PerformClick()
+            Pump(300)
+            Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
+            Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
+            Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
+            Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
+        End Sub
+
+        ' Runs frm_multi_import on the files, as ImportMultiAoc_4 hands them over, with every row checked.
+        Private Function ImportMany(ParamArray files() As String) As ListView
+            Dim frm As New frm_multi_import
+            m_UnderTest.Add(frm)
+            frm.SendOption(files)
+            frm.Show()
+            Pump(300)
+            Dim list = Field(Of ListView)(frm, "lvw_files")
+            For Each item As ListViewItem In list.Items
+                item.Checked = True
+            Next
+            Field(Of Button)(frm, "BtnImport").PerformClick()
+            Pump(1500)
+            Return list
+        End Function
+
+        <Fact>
+        Public Sub FinancialStatementImportCreatesTheCompanyFromTheFileAndThePrefill()
+            StartMcaHost()
+            Dim list = ImportMany(Fixture("FinancialStatement.xml"))
+            ' The company is made from the file and the prefill. What follows (directors and the
+            ' rest) waits on the hidden dv.aavc.aaam, which CreateCompany hands back as its result.
+            Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
+            Dim company = Rows("SELECT CompanyName FROM comaster WHERE CompanyName = 'Acme Software Private Limited'")
+            Assert.Equal(1, company.Rows.Count)
+            Assert.Equal(1, Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count)
         End Sub
     End Class
 End Namespace
