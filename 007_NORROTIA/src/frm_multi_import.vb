@@ -100,6 +100,7 @@ Public Class frm_multi_import
 
         Dim blnImported As Boolean = False
         For Each lsvItem In lvw_files.CheckedItems
+            m_filePath = CleanStr(lsvItem.SubItems(3).Text)
             ' Only a checked row whose cleaned fourth column equals m_filePath is loaded and
             ' imported; every other checked row is marked Failed in red.
             If CleanStr(lsvItem.SubItems(3).Text) = m_filePath Then
@@ -135,7 +136,7 @@ Public Class frm_multi_import
                 ' Tested in order, so a message containing "Success" is green even if it also
                 ' holds another phrase; only the last branch sets the status to Failed, the others
                 ' leave "Scanning".
-                If m_result.Contains("Success") Then
+                If m_result.IndexOf("success", StringComparison.OrdinalIgnoreCase) >= 0 Then
                     blnImported = True
                     lsvItem.BackColor = Color.LightGreen
                 ElseIf m_result.Contains("Same Period File") Then

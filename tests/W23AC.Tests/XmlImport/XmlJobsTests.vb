@@ -1,0 +1,206 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace XmlImport
+    ''' <summary>
+    ''' The XML generation and import jobs, each started as its launcher starts it, on a temp
+    ''' database holding one saved company and a chosen year. Needs a display (Xvfb).
+    ''' </summary>
+    Public Class XmlJobsTests
+        Implements IDisposable
+
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 300}
+        Private ReadOnly m_UnderTest As New List(Of Form)
+        Private ReadOnly m_Messages As New List(Of String)
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "XmlJobs_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            Dim bll As New W23ACBLL.CompanyMaster
+            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.AddCompanyList()
+            bll.Data_Login.LoginName = "admin"
+            bll.Data_Login.LoginPassword = "secret"
+            bll.AddLogin()
+            bll.Data_CompanyMaster.CompanyCIN = "U12345MH2010PTC123456"
+            bll.AddCompanyMaster()
+            bll.AddRegisterofficeAdd()
+            bll.AddCorporateofficeAdd()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            CLSCompny.c_CompId = 1
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            For Each f As Form In m_UnderTest
+                If Not f.IsDisposed Then f.Close()
+            Next
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1"
+            If m_Host IsNot Nothing Then m_Host.Close()
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        ' Modal message boxes are closed, and their text kept.
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                    Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+            Return DirectCast(form.Controls.Find(name, True)(0), T)
+        End Function
+
+        ' The data layer's own OleDb command (its stand-in over SQLite).
+        Private Shared Function Command(ByVal sql As String) As Object
+            Dim cmd As Object = Activator.CreateInstance(GetType(ConClass).Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+            cmd.CommandText = sql
+            Return cmd
+        End Function
+
+        Private Shared Function Rows(ByVal sql As String) As DataTable
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, "XmlJobsTests")
+            Dim con As New ConClass("XmlJobsTests")
+            Assert.True(con.Open())
+            Dim ds As DataSet = con.GetDataSet(Command(sql))
+            con.Close()
+            Return ds.Tables(0)
+        End Function
+
+        Private Shared Sub Exec(ByVal sql As String)
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, "XmlJobsTests")
+            Dim con As New ConClass("XmlJobsTests")
+            Assert.True(con.Open())
+            con.ExecuteNonQuery(Command(sql))
+            con.Close()
+        End Sub
+
+        Private Shared Sub Pump(Optional ByVal ms As Integer = 1500)
+            Dim stopAt As Date = Date.Now.AddMilliseconds(ms)
+            Do While Date.Now < stopAt
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+        End Sub
+
+        <Fact>
+        Public Sub Form23ACANewSavesItsRowsAndReloadsThem()
+            Exec("INSERT INTO ProductService_Master (ProductServiceCode, ProductServiceDesc) VALUES ('8471', 'Computers')")
+            Dim frm As New frm_GenerateXML23ACANew
+            m_UnderTest.Add(frm)
+            frm.SendOption()
+            frm.Show()
+            Pump()
+            Dim grid = Field(Of DataGridView)(frm, "gdv_23ACA")
+            Dim r As Integer = grid.Rows.Add()
+            grid.Rows(r).Cells(0).Value = "8471"
+            grid.Rows(r).Cells(2).Value = "1500"
+            grid.Rows(r).Cells(3).Value = "100"
+            grid.Rows(r).Cells(5).Value = "84713010"
+            grid.Rows(r).Cells(6).Value = "Laptops"
+            Field(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Dim saved = Rows("SELECT * FROM GenXML23ACA")
+            Assert.True(saved.Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Equal("Computers", saved.Rows(0)("Pro_Cat_Desc"))
+            Assert.Equal(1500.0, CDbl(saved.Rows(0)("Turnover_Pro_service_Cat")))
+            Assert.Equal("84713010", grid.Rows(0).Cells(5).Value)
+        End Sub
+
+        ' A file of this folder (fixtures ship beside the tests, not with the program).
+        Private Shared Function Fixture(ByVal name As String) As String
+            Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            Do Until File.Exists(Path.Combine(dir.FullName, "XmlImport", name))
+                dir = dir.Parent
+            Loop
+            Return Path.Combine(dir.FullName, "XmlImport", name)
+        End Function
+
+        ' The prefill host, on this machine by the McaHost setting, answers every request with the fixture.
+        Private m_Host As Global.System.Net.HttpListener
+        Private ReadOnly m_Requests As New List(Of String)
+        Private Sub StartMcaHost()
+            Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port
+            probe.Stop()
+            m_Host = New Global.System.Net.HttpListener
+            m_Host.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            m_Host.Start()
+            Dim answer As Byte() = File.ReadAllBytes(Fixture("McaPrefillAnswer.html"))
+            Dim server As New Threading.Thread(Sub()
+                                                   Try
+                                                       Do
+                                                           Dim ctx = m_Host.GetContext()
+                                                           m_Requests.Add(New StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           ctx.Response.OutputStream.Write(answer, 0, answer.Length)
+                                                           ctx.Response.Close()
+                                                       Loop
+                                                   Catch ex As Exception
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
+        End Sub
+
+        <Fact>
+        Public Sub PrefillFillsTheCompanyMasterFromTheMcaHost()
+            StartMcaHost()
+            Dim frm As New Frm_CompanyMas
+            m_UnderTest.Add(frm)
+            frm.SendOption(0, False)
+            frm.Show()
+            Pump(300)
+            Field(Of TextBox)(frm, "txtCINNo").Text = "U72200MH2009PTC191234"
+            Field(Of Button)(frm, "btnPreFill").PerformClick()
+            Pump(300)
+            Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
+            Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
+            Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
+            Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
+        End Sub
+
+        ' Runs frm_multi_import on the files, as ImportMultiAoc_4 hands them over, with every row checked.
+        Private Function ImportMany(ParamArray files() As String) As ListView
+            Dim frm As New frm_multi_import
+            m_UnderTest.Add(frm)
+            frm.SendOption(files)
+            frm.Show()
+            Pump(300)
+            Dim list = Field(Of ListView)(frm, "lvw_files")
+            For Each item As ListViewItem In list.Items
+                item.Checked = True
+            Next
+            Field(Of Button)(frm, "BtnImport").PerformClick()
+            Pump(1500)
+            Return list
+        End Function
+
+        <Fact>
+        Public Sub FinancialStatementImportCreatesTheCompanyFromTheFileAndThePrefill()
+            StartMcaHost()
+            Dim list = ImportMany(Fixture("FinancialStatement.xml"))
+            ' The company is made from the file and the prefill. What follows (directors and the
+            ' rest) waits on the hidden dv.aavc.aaam, which CreateCompany hands back as its result.
+            Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
+            Dim company = Rows("SELECT CompanyName FROM comaster WHERE CompanyName = 'Acme Software Private Limited'")
+            Assert.Equal(1, company.Rows.Count)
+            Assert.Equal(1, Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count)
+        End Sub
+    End Class
+End Namespace
