@@ -7,6 +7,9 @@ Partial Class frm_FormGNL2
     Private Function getval(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object) As Object
         Return Nothing
     End Function
+    ' The loading job the worker runs on the form's thread: master data, then the record chosen.
     Private Sub jobSelectSub()
+        Load_Data()
+        LoadFormData()
     End Sub
 End Class

@@ -36,6 +36,12 @@ Partial Public Class frm_FormGNL2
         _sFrmType = FrmType
         _iSelectedYear = gsCPNY_FSC
         _FormGNL2_ID = FormGNL2_ID
+        ' The record shown and saved (0 for a new one), its form type and the year chosen.
+        XFrmType = FrmType
+        XCode = Math.Max(FormGNL2_ID, 0)
+        W_YEAR = _iSelectedYear
+        fromYear = _iSelectedYear
+        toyear = _iSelectedYear + 1
         buildComboTaxYear()
         ' Only the sFrm_AdtYrEndDate type checks the radio button and locks the date picker; the
         ' label is hidden on both branches.
@@ -214,7 +220,7 @@ Partial Public Class frm_FormGNL2
         Me.WindowState = FormWindowState.Normal
         ' Data loading is handed to the background worker once the window is set to its normal
         ' state.
-        bkw_loaddata.RunWorkerAsync()
+        __n0ce3940bebf2b22a5d2108ec.RunWorkerAsync()
     End Sub
 
     Private Sub btn_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Close.Click, __nca358758f6d27e6cf4527293.Click

@@ -206,7 +206,7 @@ Partial Public Class frm_FormGNL2
         If Data IsNot Nothing Then
             If Data.Tables(Tbl.tFormGNL2) IsNot Nothing Then
 
-                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("VARIAB='" & Lbl.Tag & "'")
+                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & Lbl.Tag & "'")
                 If DR.Length > 0 Then
                     If DR(0).Item(TypeCode) = TVal Then
                         Dtp.Checked = True
@@ -230,7 +230,7 @@ Partial Public Class frm_FormGNL2
         If Data IsNot Nothing Then
             If Data.Tables(Tbl.tFormGNL2) IsNot Nothing Then
 
-                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("VARIAB='" & Lbl.Tag & "'")
+                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & Lbl.Tag & "'")
                 If DR.Length > 0 Then
                     If DR(0).Item(TypeCode) = 1 Then
                         rd6.Checked = True
@@ -279,7 +279,7 @@ Partial Public Class frm_FormGNL2
         If Data IsNot Nothing Then
             If Data.Tables(Tbl.tFormGNL2) IsNot Nothing Then
 
-                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("VARIAB='" & Lbl.Tag & "'")
+                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & Lbl.Tag & "'")
                 If DR.Length > 0 Then
                     Cmb.Text = GetIndName(DR(0).Item(TypeCode))
                     Cmb.Tag = DR(0).Item(TypeVal)
@@ -293,7 +293,7 @@ Partial Public Class frm_FormGNL2
         If Data IsNot Nothing Then
             If Data.Tables(Tbl.tFormGNL2) IsNot Nothing Then
 
-                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("VARIAB='" & Lbl.Tag & "'")
+                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & Lbl.Tag & "'")
                 If DR.Length > 0 Then
                     Cmb.Text = GetNOName(DR(0).Item(TypeCode))
                     Cmb.Tag = DR(0).Item(TypeVal)
@@ -311,7 +311,7 @@ Partial Public Class frm_FormGNL2
         If Data IsNot Nothing Then
             If Data.Tables(Tbl.tFormGNL2) IsNot Nothing Then
 
-                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("VARIAB='" & Lbl.Tag & "'")
+                Dim DR As DataRow() = Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & Lbl.Tag & "'")
                 If DR.Length > 0 Then
                     Txt.Text = DR(0).Item(TypeCode).ToString.Trim
                     Txt.Tag = DR(0).Item(TypeVal)

@@ -21,8 +21,14 @@ Partial Public Class frm_FormGNL2
     End Property
     Private Const AppThaiBroker As String = ""
     Private Const sEmpty As String = ""
-    Private Const FrmType48 As Integer = 0
-    Private Const Year_Selected As Integer = 0
+    ' The two GNL-2 form types the launchers open (M7: ITRRIT_GN1, ITRRIT_LHDN1).
+    Private Const FrmType48 As String = "LHDNM_GNL2"
+    ' Get_Data passes it where the data layer takes the company whose database holds the record.
+    Private ReadOnly Property Year_Selected As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend WithEvents LabelProm1 As New Label
     Friend WithEvents LabelProm2 As New Label
     Friend WithEvents LabelProm3 As New Label
@@ -44,7 +50,7 @@ Partial Public Class frm_FormGNL2
     Friend WithEvents LabelProm20 As New Label
     Private Const TVal As String = ""
     Private Const TypeVal As Integer = 0
-    Private Const FrmType22 As Integer = 0
+    Private Const FrmType22 As String = "ITR_GNL2"
 
     ' A database value as text; "" for a null.
     Private Function get_nvl(ByVal value As Object) As String
@@ -56,25 +62,25 @@ Partial Public Class frm_FormGNL2
     Friend WithEvents dtpDataComp3 As New DateTimePicker
     Friend WithEvents dtpDataComp4 As New DateTimePicker
     Friend WithEvents dtpDataComp5 As New DateTimePicker
-    Friend WithEvents lblDData_inputDt1 As New Label
-    Friend WithEvents lblDData_inputDt2 As New Label
-    Friend WithEvents lblDataApprovazione As New Label
-    Friend WithEvents lblDataChiusura As New Label
+    Friend WithEvents lblDData_inputDt1 As New Label With {.Tag = "DData_inputDt1"}
+    Friend WithEvents lblDData_inputDt2 As New Label With {.Tag = "DData_inputDt2"}
+    Friend WithEvents lblDataApprovazione As New Label With {.Tag = "DataApprovazione"}
+    Friend WithEvents lblDataChiusura As New Label With {.Tag = "DataChiusura"}
     Friend WithEvents lblDataComp1 As New Label
     Friend WithEvents lblDataComp2 As New Label
     Friend WithEvents lblDataComp3 As New Label
     Friend WithEvents lblDataComp4 As New Label
     Friend WithEvents lblDataComp5 As New Label
-    Friend WithEvents lblDataDeposito As New Label
-    Friend WithEvents lblDataFirma As New Label
-    Friend WithEvents lblDproc As New Label
-    Friend WithEvents lblNomeRap As New Label
-    Friend WithEvents lblRscodfisc As New Label
+    Friend WithEvents lblDataDeposito As New Label With {.Tag = "DataDeposito"}
+    Friend WithEvents lblDataFirma As New Label With {.Tag = "DataFirma"}
+    Friend WithEvents lblDproc As New Label With {.Tag = "Dproc"}
+    Friend WithEvents lblNomeRap As New Label With {.Tag = "NomeRap"}
+    Friend WithEvents lblRscodfisc As New Label With {.Tag = "Rscodfisc"}
     Friend WithEvents lblRscodfiscComp As New Label
-    Friend WithEvents lblRscodpiva As New Label
+    Friend WithEvents lblRscodpiva As New Label With {.Tag = "Rscodpiva"}
     Friend WithEvents lblRscodpivaComp As New Label
-    Friend WithEvents lblRsrfcann As New Label
-    Friend WithEvents lblStatoRap As New Label
+    Friend WithEvents lblRsrfcann As New Label With {.Tag = "Rsrfcann"}
+    Friend WithEvents lblStatoRap As New Label With {.Tag = "StatoRap"}
     Friend WithEvents tbxRscodfiscComp As New TextBox
     Friend WithEvents tbxRscodpivaComp As New TextBox
 
@@ -92,5 +98,6 @@ Partial Public Class frm_FormGNL2
             End Get
         End Property
     End Class
-    Private Const TypeCode As String = ""
+    ' The column of Tbl_FormGNL2 that holds an element's value.
+    Private Const TypeCode As String = "DataInput"
 End Class

@@ -16,9 +16,9 @@ Partial Public Class frm_FormGNL2
         End Function
     End Class
 
-    ''' <summary>Table names of the form's data set: values the code hides, plain stand-ins ("").</summary>
+    ''' <summary>The table of the form's rows, as the data layer names it.</summary>
     Private NotInheritable Class Tbl
-        Friend Const tFormGNL2 As String = ""
+        Friend Const tFormGNL2 As String = "Tbl_FormGNL2"
     End Class
 
     ''' <summary>The screen's texts in another language; no file holds them, so they stay as designed.</summary>
@@ -56,9 +56,28 @@ Partial Public Class frm_FormGNL2
         XCode = _IDCreatedFormType
     End Sub
 
-    ''' <summary>Shows the saved record again.</summary>
+    ''' <summary>
+    ''' Shows the saved record again: each row goes back to the control Save reads it from (by the
+    ''' label's Tag, its element name), whose Tag keeps the row's ID so the next save updates it.
+    ''' </summary>
     Private Sub LoadFormData()
-        Get_Data()
+        If XCode <= 0 Then Return
+        Data = New W23ACBLL.FormGNL2_BLL().GetData_FormGNL2(Year_Selected, XFrmType, XCode)
+        Dim fields As Object(,) = {{lblDproc, rdbB1cprGrp1}, {lblRscodfisc, tbxCodfisc}, {lblRsrfcann, tbxNumRi}, {lblDData_inputDt1, dtpDData_inputDt1}, {lblDData_inputDt2, dtpDData_inputDt2}, {lblRscodpiva, tbxCodpiva}, {lblNomeRap, tbxNomeRap}, {lblDataChiusura, dtpDataChiusura}, {lblDataApprovazione, dtpDataApprovazione}, {lblDataDeposito, dtpDataDeposito}, {lblStatoRap, cbxStatoRap}, {lblDataFirma, dtpDataFirma}}
+        For i As Integer = 0 To fields.GetUpperBound(0)
+            Dim ctl As Control = fields(i, 1)
+            For Each dr As DataRow In Data.Tables(Tbl.tFormGNL2).Select("ElementName='" & fields(i, 0).Tag & "'")
+                ctl.Tag = dr("ID")
+                Dim value As String = get_nvl(dr(TypeCode))
+                If TypeOf ctl Is DateTimePicker Then
+                    CType(ctl, DateTimePicker).Checked = value <> ""
+                    If value <> "" Then CType(ctl, DateTimePicker).Value = NumberToDate(value)
+                ElseIf TypeOf ctl Is TextBox Then
+                    ctl.Text = value
+                End If
+            Next
+        Next
+        View_Data()
     End Sub
 
     ''' <summary>Names of the stored codes: no table of the form holds them, so the code is shown as stored.</summary>

@@ -14,13 +14,26 @@ Partial Class frm_FormGNL2_NewOrUpdate
     End Function
     Friend Sub LvWdCleaner(ByVal arg1 As Object)
     End Sub
-    Friend mdi_Main As Object
+    Friend ReadOnly Property mdi_Main As Form
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
     ' Message boxes carry the program name as their title.
     Friend ReadOnly Property vg_MsgBoxTitle As String
         Get
             Return M_APP_NAME
         End Get
     End Property
-    Friend vg_Ndos As Object
-    Friend vg_period As Object
+    ' The company worked on and the year chosen, whose records the list shows.
+    Friend ReadOnly Property vg_Ndos As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Friend ReadOnly Property vg_period As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
 End Class

@@ -49,24 +49,24 @@ Public Class frm_FormGNL2_NewOrUpdate
 
         'Initialize BLL object
         o_mttstd_BLL = New W23ACBLL.FormGNL2_BLL
-        ' Only a table named "DtTable" in the returned DataSet is read; if the DataSet or that
+        ' Only the table Tbl_FormGNL2_2 in the returned DataSet is read; if the DataSet or that
         ' table is missing, the list stays empty.
         dt_values = o_mttstd_BLL.GetData(vg_Ndos, vg_period, vg_frmTyp)
         o_mttstd_BLL = Nothing
 
         If dt_values IsNot Nothing Then
-            If dt_values.Tables("DtTable") IsNot Nothing Then
-                If dt_values.Tables("DtTable").Rows.Count > 0 Then
-                    For Each r As DataRow In dt_values.Tables("DtTable").Rows
+            If dt_values.Tables("Tbl_FormGNL2_2") IsNot Nothing Then
+                If dt_values.Tables("Tbl_FormGNL2_2").Rows.Count > 0 Then
+                    For Each r As DataRow In dt_values.Tables("Tbl_FormGNL2_2").Rows
                         ' The record ID goes in the first column, which has zero width, and again
                         ' in the third column, which is also hidden. Editing reads SubItems(2) and
                         ' deleting reads SubItems(0).
-                        Dim l As ListViewItem = lvw_FormGNL2_2_Data.Items.Add(CStr(CtoO(r.Item("rApp_Form_ID"))))
+                        Dim l As ListViewItem = lvw_FormGNL2_2_Data.Items.Add(CStr(CtoO(r.Item("ID"))))
                         ' The date is formatted with StdFr only when CmpDt against 01/01/1753
                         ' returns true; otherwise the cell is blank. Both day and month are 01, so
                         ' the culture's date order does not change the parsed value.
-                        l.SubItems.Add(IIf(CmpDt(CtoO(r.Item("rApp_frm_Date")), CDate("01/01/1753")), UtilHelper.StdFr(CtoO(r.Item("rApp_frm_Date"))), ""))
-                        l.SubItems.Add(CtoO(r.Item("rApp_Form_ID")))
+                        l.SubItems.Add(IIf(CmpDt(CtoO(r.Item("DataInput2")), CDate("01/01/1753")), UtilHelper.StdFr(CtoO(r.Item("DataInput2"))), ""))
+                        l.SubItems.Add(CtoO(r.Item("ID")))
                     Next
 
                 End If

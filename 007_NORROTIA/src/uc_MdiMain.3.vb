@@ -296,7 +296,7 @@ Partial Public Class uc_MdiMain
     Private Sub Form28() Handles ToolStripForm28.Click
         Me.Cursor = Cursors.WaitCursor
         Dim obj28BLL As New FormGNL2_BLL
-        If obj28BLL.CheckRecordExist(CLSCompny.c_CompId, CLSCompny.c_CoRegNo, General.G_FORMGNL2_TEMPLATE_FORM28) = True Then
+        If obj28BLL.CheckRecordExist(FinYear, CLSCompny.c_CompId, General.G_FORMGNL2_TEMPLATE_FORM28) = True Then
             Dim frmform28 As New frm_FormGNL2_NewOrUpdate
             Me.Cursor = Cursors.Default
             frmform28.Sendoption(General.G_FORMGNL2_TEMPLATE_FORM28)

@@ -60,7 +60,8 @@ Partial Public Class uc_MdiMain
     Private NotInheritable Class General
         Friend Const [Financial_Year] As String = ""
         Friend Const [G_DEFAULT] As Integer = WorkDirectChangeNon
-        Friend Const [G_FORMGNL2_TEMPLATE_FORM28] As String = ""
+        ' The GNL-2 form type, as the E-forms menu's GNL-2 launcher (MdiMain ITRRIT_GN1) keeps it.
+        Friend Const [G_FORMGNL2_TEMPLATE_FORM28] As String = "ITR_GNL2"
         Friend Const [G_FORMGNL3_TEMPLATE_FORM29] As String = ""
         Friend Const [G_NOTEXIST] As Integer = WorkDirectChangeChk101
         Friend Const [G_REGISTER_AOC] As Integer = 0
