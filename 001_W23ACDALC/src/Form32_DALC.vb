@@ -162,6 +162,8 @@ Public Class Form32_DALC
                                 ' transaction, right after the insert, so it belongs to the row
                                 ' just written before any other insert runs.
                                 l_New_Inserted_ID = DatabaseSetup.GetNewInsertedID(objConn, DALC.Constants.f32m)
+                                ' The main record is saved; a failing detail row below turns this back.
+                                gw_exception.Message = BrasatiaException.Constants.flagSuccessful
                                 While itrForm32_Dir_Dtls.MoveNext
                                     w32_Dir = CType(itrForm32_Dir_Dtls.Current, Form32_DirDtls)
                                     ' Links the director detail to the new main record before its
@@ -279,7 +281,7 @@ Public Class Form32_DALC
                             lresult = objConn.ExecuteNonQuery(cmdToExecute)
 
                             If (lresult > Constants.LNG_ZERO) Then
-
+                                gw_exception.Message = BrasatiaException.Constants.flagSuccessful
                                 While itrForm32_Dir_Dtls.MoveNext() <> Constants.LNG_ZERO
                                     w32_Dir = CType(itrForm32_Dir_Dtls.Current, Form32_DirDtls)
                                     ' Director rows get the existing main ID, which never changes

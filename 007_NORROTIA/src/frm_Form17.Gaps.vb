@@ -65,7 +65,8 @@ Partial Class frm_Form17
     Private Const Tab_AdCode As String = "Tab_AdCode"
     Private Const Tab_Chartedas As String = "Tab_Chartedas"
     Private Const Tab_InvestorType As String = "Tab_InvestorType"
-    Private Table_Form17 As Object
+    ' The table GetData_Form17 returns (Form17_DALC.GetDataForm17).
+    Private Const Table_Form17 As String = "tbl_Form17"
     Private Function Validate_Char_Day_Month_Year(ByVal p1 As Object) As Object
         Return Nothing
     End Function

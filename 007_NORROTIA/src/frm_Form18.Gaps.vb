@@ -193,7 +193,25 @@ Partial Class frm_Form18
     Friend WithEvents txtreg00121 As New TextBox
     Friend WithEvents txtreg00141 As New TextBox
     Private w23acBook As Object
-    Private w23aceparamcls As Object
+    ' The program's settings the generate step reads: the demo flag, the company worked on and the
+    ' message-box title.
+    Private NotInheritable Class w23aceparamcls
+        Friend Shared ReadOnly Property b_DemoVersion As Boolean
+            Get
+                Return gg_IsDemo
+            End Get
+        End Property
+        Friend Shared ReadOnly Property s_companyname As String
+            Get
+                Return strCompanyName
+            End Get
+        End Property
+        Friend Shared ReadOnly Property s_VersionMsg As String
+            Get
+                Return AppTitle
+            End Get
+        End Property
+    End Class
     Private x_CRMI As Object
     Private x_CRPL As Object
     Private x_NER As Object

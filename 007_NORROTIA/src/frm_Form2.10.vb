@@ -63,9 +63,10 @@ Partial Public Class frm_Form2
             TextBoxDiaryMinutes_5_6.Text = ""
         End If
 
-        ' This check uses the untrimmed text, so a rate made only of spaces does not reach it.
+        ' This check uses the untrimmed text; it clears the amount as the check above does, so setting
+        ' it raises no further TextChanged.
         If TextBox_Rate_5_6.Text = "" Then
-            TextBox_Amount_5_6.Text = 0
+            TextBox_Amount_5_6.Text = ""
         End If
         If TextBox_Amount_5_6.Text.Trim = "" Then
             TextBoxDiaryMinutes_5_6.Text = ""
@@ -87,7 +88,7 @@ Partial Public Class frm_Form2
         End If
 
         If TextBox_Rate_10_11.Text = "" Then
-            TextBox_Amount_10_11.Text = 0
+            TextBox_Amount_10_11.Text = ""
         End If
         If TextBox_Amount_10_11.Text.Trim = "" Then
             TextBoxOutcryMinutes_10_11.Text = ""
@@ -120,7 +121,7 @@ Partial Public Class frm_Form2
 
         End If
         If TextBox_Rate_15_16.Text = "" Then
-            TextBox_Amount_15_16.Text = 0
+            TextBox_Amount_15_16.Text = ""
         End If
         If TextBox_Amount_15_16.Text.Trim = "" Then
             TextBoxActualMinutes_15_16.Text = ""
@@ -141,7 +142,7 @@ Partial Public Class frm_Form2
             TextBoxInterpreterMinutes_20_21.Text = ""
         End If
         If TextBox_Rate_20_21.Text = "" Then
-            TextBox_Amount_20_21.Text = 0
+            TextBox_Amount_20_21.Text = ""
         End If
         If TextBox_Amount_20_21.Text.Trim = "" Then
             TextBoxInterpreterMinutes_20_21.Text = ""
@@ -172,7 +173,7 @@ Partial Public Class frm_Form2
 
         End If
         If TextBox_Rate_35_36.Text = "" Then
-            TextBox_Amount_35_36.Text = 0
+            TextBox_Amount_35_36.Text = ""
         End If
         If TextBox_Amount_35_36.Text.Trim = "" Then
             TextBoxMinutesFor_35_36.Text = ""
@@ -194,7 +195,7 @@ Partial Public Class frm_Form2
 
         End If
         If TextBox_Rate_40_41.Text = "" Then
-            TextBox_Amount_40_41.Text = 0
+            TextBox_Amount_40_41.Text = ""
         End If
         If TextBox_Amount_40_41.Text.Trim = "" Then
             TextBox_MinutesFor_40_41.Text = ""
@@ -224,7 +225,7 @@ Partial Public Class frm_Form2
 
         End If
         If TextBox_Rate_45_46.Text = "" Then
-            TextBox_Amount_45_46.Text = 0
+            TextBox_Amount_45_46.Text = ""
         End If
         If TextBox_Amount_45_46.Text.Trim = "" Then
             TextBoxMileageminutes_45_46.Text = ""
@@ -248,7 +249,7 @@ Partial Public Class frm_Form2
 
         End If
         If TextBox_Rate_50_51.Text = "" Then
-            TextBox_Amount_50_51.Text = 0
+            TextBox_Amount_50_51.Text = ""
         End If
         If TextBox_Amount_50_51.Text.Trim = "" Then
             TextBoxMinutesFor_50_51.Text = ""
