@@ -1174,6 +1174,7 @@ Partial Public Class frm_Form2
         Me.Controls.Add(Me.txt_ValueB1)
         Me.TabCtrl = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.TabCtrl)
+        Me.TabCtrl.TabPages.AddRange(New System.Windows.Forms.TabPage() {New TabPage(), New TabPage(), New TabPage(), New TabPage(), New TabPage(), New TabPage(), New TabPage(), New TabPage(), New TabPage()})
         Me.txt_DetailB1 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_DetailB1)
         Me.txt_SubValueB1 = New WebControl.WebTextBox()

@@ -63,6 +63,7 @@ Partial Public Class frm_Form2
         Me.StrFrmType = FrmType
         Me.ConAgainst = GetKEYID()
         Me.Form2_ID = Form2_ID
+        If Form2_ID > 0 Then MoveForm(Form2_ID)
 
         ' Both pick lists are filled before the branch below loads saved values or sets defaults.
         Me.SetData66()

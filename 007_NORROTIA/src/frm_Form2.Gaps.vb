@@ -60,8 +60,15 @@ Partial Class frm_Form2
     Friend gv_StrProviderCode As Object
     Friend Sub SetValueOnApplicationTip(ParamArray args() As Object)
     End Sub
-    Friend ValidateControlsData As Object
+    ' The form's checks (aarv) return True when one fails.
+    Friend ReadOnly Property ValidateControlsData As Boolean
+        Get
+            Return Not aarv()
+        End Get
+    End Property
+    ' The form's save routine.
     Friend Sub btnForm2Save(ParamArray args() As Object)
+        ClickSaveButton()
     End Sub
     Friend Sub SetWindowState(ParamArray args() As Object)
     End Sub
@@ -143,7 +150,11 @@ Partial Class frm_Form2
     End Sub
     Friend Sub AddFileAttach(ParamArray args() As Object)
     End Sub
+    ' After a save the form works on the record saved: the next save updates it and the XML is
+    ' generated for it.
     Friend Sub MoveForm(ParamArray args() As Object)
+        mFormYear = CInt(args(0))
+        isFromOpen = mFormYear
     End Sub
     Friend NotInheritable Class er
         Public Shared Function getEr(ParamArray args() As Object) As Object
