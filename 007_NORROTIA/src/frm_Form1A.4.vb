@@ -36,6 +36,7 @@ Partial Public Class frm_Form1A
         WebUtil.InitControls(Me)
 
         strTypeDF = FrmType
+        FormType = FrmType
         Myapp = WebAIRBL.ApplicationNAme
         Myapp = Myapp.ToUpper
 

@@ -52,10 +52,10 @@ Partial Class frm_Form1A
             Return ""
         End Function
     End Class
-    Friend WithEvents cmbField06 As New ComboBox
-    Friend WithEvents cmbField07 As New ComboBox
-    Friend WithEvents cmbField08 As New ComboBox
-    Friend WithEvents cmbField24 As New ComboBox
+    Friend WithEvents cmbField06 As New WebControl.WebCombo
+    Friend WithEvents cmbField07 As New WebControl.WebCombo
+    Friend WithEvents cmbField08 As New WebControl.WebCombo
+    Friend WithEvents cmbField24 As New WebControl.WebCombo
     Friend Const conf_inf_dev As String = ""
     Friend Const conf_inf_nomb As String = ""
     Friend Const conf_inf_nomb_ec As String = ""
@@ -84,14 +84,23 @@ Partial Class frm_Form1A
     End Function
     Friend Sub fn_Set_Address_Details()
     End Sub
+    ' The form's fields go to the business object Insert sends (FillForm1AData stages them on
+    ' objForm1A_BLL), for the year chosen.
     Friend Sub fn_Set_Form1A_Details()
+        objForm1A_BLL = aobjDataLayer
+        finYear = Global.NORROTIA.FinYear
+        FillForm1AData()
     End Sub
     Friend Sub fn_Set_Promoter_Details()
     End Sub
+    ' The record just saved becomes the one the form works on, so the next save updates it.
     Friend Sub fn_Update_Saved_ID(ByVal arg1 As Object)
+        gvar_TransactionID = CInt(arg1)
+        MasterID = CInt(arg1)
     End Sub
-    Friend Function fn_Validate() As Object
-        Return Nothing
+    ' The form's check before a save.
+    Friend Function fn_Validate() As Boolean
+        Return fn_check_No_Director_Add_State()
     End Function
     Friend WithEvents gb_Address_New As New GroupBox
     Friend gblnMakerChecker As Object
@@ -285,7 +294,12 @@ Partial Class frm_Form1A
     Friend NotInheritable Class WebAIRBL
         Public Const ApplicationNAme As String = ""
     End Class
-    Friend ws_Company_Change_Code As Object
+    ' The company the form is saved for and read from: the company worked on.
+    Friend ReadOnly Property ws_Company_Change_Code As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Function ws_ROC_Code() As Object
         Return Nothing
     End Function
