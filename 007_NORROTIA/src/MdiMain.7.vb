@@ -179,7 +179,7 @@ Partial Public Class MdiMain
     End Sub
     ''' <summary>
     ''' The table name doubles as the option string for both the chooser and the entry form. A
-    ''' present but empty Form23_TEMP passes 1 and a missing table passes 0, the same mapping as
+    ''' present but empty tblForm23 passes 1 and a missing table passes 0, the same mapping as
     ''' Form 8.
     ''' </summary>
     Private Sub ITRRIT_Form23() Handles __nab897fbdedfa502b2d839b6a.Click
@@ -189,8 +189,8 @@ Partial Public Class MdiMain
         Application.DoEvents()
         Dim ObjForm23_BLL As New Form23_BLL
         Dim ds As Data.DataSet = ObjForm23_BLL.GetData(GetassType, GetBizsno)
-        If Not ds.Tables("Form23_TEMP") Is Nothing Then
-            If ds.Tables("Form23_TEMP").Rows.Count > 0 Then
+        If Not ds.Tables("tblForm23") Is Nothing Then
+            If ds.Tables("tblForm23").Rows.Count > 0 Then
                 Dim shwNew As New frm_Form23_NewOrUpdate
                 shwNew.Sendoption("Form23_TEMP")
                 shwNew.Show()

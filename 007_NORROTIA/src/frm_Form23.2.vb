@@ -2004,6 +2004,11 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.n60f36778672960a29dea1793)
         Me.n332078622e9d44ebffd2e1df = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.n332078622e9d44ebffd2e1df)
+        ' The pages the checks select (0 to 9); the first holds the four filing-type check boxes.
+        For i As Integer = 0 To 9
+            Me.n332078622e9d44ebffd2e1df.TabPages.Add(New System.Windows.Forms.TabPage())
+        Next
+        Me.n332078622e9d44ebffd2e1df.TabPages(0).Controls.AddRange(New System.Windows.Forms.Control() {Me.n2f0fd1e89b8de1d57292742e, Me.n83891d7fe85c33e52c8b4e58, Me.n36a9e7f1c95b82ffb99743e0, Me.necabcf9456f655b8133caeb0})
         Me.nabaf3907d9d8ae0f0abff3e5 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.nabaf3907d9d8ae0f0abff3e5)
         Me.n4a095b18e3bbcbddb68389e0 = New System.Windows.Forms.DateTimePicker()

@@ -65,6 +65,9 @@ Partial Public Class frm_Form23
         sFormType = FrmType
         iFinYear = GBL_FYNumeric()
         iForm23ID = Form23_ID
+        ' The form type and year every saved row carries.
+        aso = sFormType
+        asp = iFinYear
 
         ' New lists are created on every call, so IDs marked for deletion in an earlier session
         ' are not carried into this one.

@@ -5,9 +5,9 @@ Partial Public Class frm_Form23
         Return CompanyID
     End Function
 
-    ''' <summary>The financial year the form is filed for, as its starting year (April to March).</summary>
+    ''' <summary>The financial year the form is filed for: the year chosen (its starting year, April to March).</summary>
     Private Function GBL_FYNumeric() As Integer
-        Return If(Date.Today.Month >= 4, Date.Today.Year, Date.Today.Year - 1)
+        Return FinYear
     End Function
 
     ''' <summary>Keeps the form hidden while it is filled, so it is shown once, complete.</summary>
@@ -92,7 +92,8 @@ Partial Public Class frm_Form23
     End Sub
 
     Private Sub auh()
-        ' Nothing more is stored once the filing has its ID.
+        ' The filing saved is the profile the grids and the generate step work on.
+        ProfileId = asq
     End Sub
 
     ''' <summary>The liquidator list frm_AddLiquidator works on (it is opened with this list's selected index).</summary>

@@ -1,0 +1,47 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace EForms1
+    Public Class Form23Tests
+        Inherits EFormsHarness
+
+        <Fact>
+        Public Sub Form23ChecksTheFilingTypeThenSavesForTheYearAndComesBack()
+            Launch(Main, "ITRRIT_Form23")
+            Dim frm = Opened(Of frm_Form23)()
+            Dim tabs = Field(Of TabControl)(frm, "n332078622e9d44ebffd2e1df")
+            ' Save on an empty screen: the filing-type check answers on the first page.
+            Messages.Clear()
+            Field(Of Button)(frm, "cmdSave").PerformClick()
+            Pump()
+            Assert.Single(Messages)
+            Assert.Equal(0, tabs.SelectedIndex)
+            Assert.Equal(0, Query("SELECT * FROM tblForm23").Rows.Count)
+
+            ' The filing-type boxes are on the form, so one can be ticked.
+            Dim filingType = Field(Of CheckBox)(frm, "n83891d7fe85c33e52c8b4e58")
+            Assert.Same(tabs.TabPages(0), filingType.Parent)
+            filingType.Checked = True
+            Field(Of TextBox)(frm, "ne7cf46a078fed4fafd0b5e3a").Text = "Mumbai"
+            Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked = True
+            Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text = "Director"
+            Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text = "Anil Kumar"
+            Field(Of Button)(frm, "cmdSave").PerformClick()
+            Pump()
+            Field(Of Button)(frm, "cmdSave").PerformClick()
+            Pump()
+            Dim rows = Query("SELECT * FROM tblForm23")
+            Assert.Equal(1, rows.Rows.Count)
+            Assert.Equal("Mumbai", rows.Rows(0)("dataInput3"))
+            Assert.Equal(CLng(Year), CLng(rows.Rows(0)("FinYear")))
+            frm.Close()
+
+            ' Reopened for the year: the chooser lists the saved filing.
+            Launch(Main, "ITRRIT_Form23")
+            Dim chooser = Opened(Of frm_Form23_NewOrUpdate)()
+            Assert.NotNull(chooser)
+            Assert.Equal(1, Field(Of ListView)(chooser, "lvw_Form23_Data").Items.Count)
+        End Sub
+    End Class
+End Namespace
