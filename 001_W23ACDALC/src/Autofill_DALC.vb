@@ -114,6 +114,7 @@ Public Class Autofill_DALC
             ' caller's incoming value.
             If objWebException.Message = "DBOK" Then
                 objConnection.Commit()
+                ret = True
 
             Else
                 objConnection.RollBack()

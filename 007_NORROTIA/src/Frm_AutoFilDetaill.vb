@@ -9,7 +9,7 @@ Imports W23ACBLL.Common
 ''' marshals FillFrom onto the UI thread to fill the fields from "list_Table". Save_fillData copies
 ''' the fields into Data_Autofill and inserts them, then either closes (insert mode, set through
 ''' SendOption before showing) or reloads and confirms. IsCloseWithoutSaving is the shared state:
-''' set True after a successful save, reset after each reload, and read on closing to make the main
+''' True from SendOption until a successful save or reload sets it False, and read on closing to make the main
 ''' menu and parent label reload their settings.
 ''' </summary>
 Public Class Frm_AutoFilDetaill
@@ -32,8 +32,8 @@ Public Class Frm_AutoFilDetaill
 
     Public Sub SendOption(ByVal openType As Integer)
         _OpenType = openType
-        ' The integer 0 converts to False, so a fresh open starts with no pending save.
-        IsCloseWithoutSaving = 0
+        ' A fresh open counts as closed without saving until a save succeeds.
+        IsCloseWithoutSaving = True
     End Sub
 
 
@@ -66,9 +66,9 @@ Public Class Frm_AutoFilDetaill
         W_AutofillDetail_BLL.Data_Autofill.AutoFillFlag = cmb_Round.SelectedIndex + 1
         W_AutofillDetail_BLL.AddAutoFill()
         If W_AutofillDetail_BLL.Insert(W_BrasatiaException, ActionCombo._Save) Then
-            IsCloseWithoutSaving = 1
+            IsCloseWithoutSaving = False
             ' In insert mode the dialog closes straight away, skipping the reload and
-            ' confirmation, so FormClosing sees the flag still True.
+            ' confirmation, so FormClosing sees the flag still False.
             If _OpenType = VariableConstant.OpentypeIsInsert Then
                 W_Frm_wait.Close()
                 Me.Close()
@@ -151,7 +151,7 @@ Public Class Frm_AutoFilDetaill
     Private Sub Frm_AutoFilDetaill_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Only a dialog opened for insert that saved successfully refreshes the other screens;
         ' exceptions from those reloads are swallowed so closing always goes on.
-        If IsCloseWithoutSaving = True And _OpenType = VariableConstant.OpentypeIsInsert Then
+        If IsCloseWithoutSaving = False And _OpenType = VariableConstant.OpentypeIsInsert Then
             If GL_MainMenu IsNot Nothing Then
                 Try
                     GL_MainMenu.LoadSettings()

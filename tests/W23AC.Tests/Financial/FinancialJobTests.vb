@@ -1,0 +1,179 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace Financial
+    ''' <summary>
+    ''' The financial data jobs (JOBS.md section C), each screen created and given its options as
+    ''' its launcher does, for a saved company and a chosen year; message boxes are closed by a
+    ''' timer. Needs a display (build.sh runs the tests under Xvfb).
+    ''' </summary>
+    Public Class FinancialJobTests
+        Implements IDisposable
+
+        Private Const Year As Integer = 2023
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 200}
+        Private ReadOnly m_UnderTest As New List(Of Form)
+        Private ReadOnly m_Messages As New List(Of String)
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "FinancialJobTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            Dim bll As New W23ACBLL.CompanyMaster
+            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.Data_Login.LoginName = "admin"
+            bll.Data_Login.LoginPassword = "secret"
+            bll.Data_CompanyMaster.SubsdiaryTotNo = 2
+            bll.AddCompanyList()
+            bll.AddLogin()
+            bll.AddCompanyMaster()
+            bll.AddRegisterofficeAdd()
+            bll.AddCorporateofficeAdd()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            CLSCompny.c_CompId = 1
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = Year
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            For Each f In m_UnderTest
+                If Not f.IsDisposed Then f.Dispose()
+            Next
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        ' Closes every open form that is not under test (message boxes, wait windows), noting texts.
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait Then
+                    m_Messages.Add(String.Join("|", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            m_UnderTest.Add(frm)
+            frm.Show()
+            Settle()
+            Return frm
+        End Function
+
+        ' Lets the load workers and the invoked fills run.
+        Private Shared Sub Settle(Optional ByVal ms As Integer = 1500)
+            Dim until = Date.Now.AddMilliseconds(ms)
+            While Date.Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            End While
+        End Sub
+
+        Private Shared Function Field(Of T As Control)(ByVal form As Control, ByVal name As String) As T
+            Return DirectCast(form.Controls.Find(name, True)(0), T)
+        End Function
+
+        Private Shared Sub Click(ByVal form As Control, ByVal name As String)
+            Field(Of Button)(form, name).PerformClick()
+            Settle(800)
+        End Sub
+
+        ' The rows a query gives, read through the data layer's own connection class.
+        Private Shared Function Rows(ByVal sql As String) As DataRowCollection
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", "", "FinancialJobTests")
+            Dim con As Object = New ConClass("FinancialJobTests")
+            con.Open()
+            Dim cmd As Object = Activator.CreateInstance(GetType(ConClass).Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+            Dim ds As DataSet = con.GetDataSet(cmd, New ArrayList From {sql}, New ArrayList From {"T"})
+            con.Close()
+            Return ds.Tables("T").Rows
+        End Function
+
+        <Fact>
+        Public Sub AutoFillDetailsSaveReloadAndOpenTheGate()
+            Dim frm = Open(New Frm_AutoFilDetaill)
+            frm.SendOption(1)
+            Assert.True(frm.IsCloseWithoutSaving)
+            Field(Of TextBox)(frm, "txt_LblCol").Text = "3"
+            Field(Of TextBox)(frm, "txt_Row").Text = "4"
+            Field(Of TextBox)(frm, "txt_Col").Text = "5"
+            Field(Of ComboBox)(frm, "cmb_Round").SelectedIndex = 1
+            Click(frm, "btn_Save")
+            ' The gate closes after a good save and lets the launcher go on.
+            Assert.True(frm.IsDisposed OrElse Not frm.Visible)
+            Assert.False(frm.IsCloseWithoutSaving)
+            Assert.True(New W23ACBLL.AutofillDetail_BLL().IsRecordSaved(1))
+
+            Dim again = Open(New Frm_AutoFilDetaill)
+            Assert.Equal("3", Field(Of TextBox)(again, "txt_LblCol").Text)
+            Assert.Equal(1, Field(Of ComboBox)(again, "cmb_Round").SelectedIndex)
+            Field(Of TextBox)(again, "txt_Row").Text = "9"
+            Click(again, "btn_Save")
+            Dim saved = Rows("SELECT * FROM Autofill")
+            Assert.Equal(1, saved.Count)
+            Assert.Equal(9L, CLng(saved(0)("AfterRow")))
+        End Sub
+
+        <Fact>
+        Public Sub SubsidiaryCountIsTheCompanysOwn()
+            Dim main As New MdiMain
+            Assert.Equal(2, main.GetNoOfSubComp())
+            CLSCompny.c_CompId = 7
+            Assert.Equal(0, main.GetNoOfSubComp())
+            main.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub EquityShareBreakupSavesForTheYearAndShowsItAgain()
+            Dim frm As New frm_EquityShareBreakup
+            frm.SendOption("EQUITY")
+            Open(frm)
+            Field(Of TextBox)(frm, "txt_frmCntrlStGovt").Text = "60"
+            Field(Of TextBox)(frm, "txt_frmOthers").Text = "30"
+            Click(frm, "btn_save")
+            ' The total must be 100: nothing is written.
+            Assert.Equal(0, Rows("SELECT * FROM EquityShareBreakup").Count)
+            Field(Of TextBox)(frm, "txt_frmOthers").Text = "40"
+            Click(frm, "btn_save")
+            Click(frm, "btn_save")
+            Assert.Equal(13, Rows("SELECT * FROM EquityShareBreakup WHERE Fyear = 2023").Count)
+
+            Dim again As New frm_EquityShareBreakup
+            again.SendOption("EQUITY")
+            Open(again)
+            Assert.Equal("60", Field(Of TextBox)(again, "txt_frmCntrlStGovt").Text)
+            Assert.Equal("100", Field(Of TextBox)(again, "txt_frmTotal").Text)
+        End Sub
+
+        <Fact>
+        Public Sub SpecifiedBankNotesAddUpSaveOnceAndGoToTheNextPage()
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim frm As New frm_DetlSpecBnkNotes
+            frm.sendoption("SBN")
+            Open(frm)
+            Click(frm, "btn_save")
+            Assert.Equal(15, Rows("SELECT * FROM AOC4_SBN").Count)
+            Field(Of TextBox)(frm, "txt_SBN_ClosCash_Old").Text = "5000"
+            Field(Of TextBox)(frm, "txt_OtherDn_ClosCash_Old").Text = "1200"
+            Assert.Equal("6200", Field(Of TextBox)(frm, "txt_Tot_ClosCash_Old").Text)
+            Click(frm, "btn_save")
+            Assert.Equal(15, Rows("SELECT * FROM AOC4_SBN WHERE Fyear = 2023").Count)
+
+            Dim again As New frm_DetlSpecBnkNotes
+            again.sendoption("SBN")
+            Open(again)
+            Assert.Equal("6200", Field(Of TextBox)(again, "txt_Tot_ClosCash_Old").Text)
+            Click(again, "btn_next")
+            Assert.Contains(gg_MdiMain.MdiChildren, Function(f) TypeOf f Is frm_DetailswrtCompaniesNew)
+        End Sub
+    End Class
+End Namespace
