@@ -98,10 +98,10 @@ Public Class EquityShareBreakup_DALC
         Try
             If objCon.Open Then
                 objCommand = New OleDb.OleDbCommand
-                ' Single quotes in the form type are doubled before it goes into the literal. Only
-                ' rows with flagn1=1 are read.
-                List_WhereParam.Add(" Where FYear = " + FYear.ToString() + " And SupplementType='" & Replace(_frmtype, "'", "''") & "'" & " AND flagn1=1")
-                List_TabName.Add(DB_EquityShare)
+                ' Single quotes in the form type are doubled before it goes into the literal.
+                List_WhereParam.Add("SELECT * FROM " & DB_EquityShare & " Where FYear = " + FYear.ToString() + " And FrmType='" & Replace(_frmtype, "'", "''") & "'")
+                ' The screen reads the rows as table Equity.
+                List_TabName.Add("Equity")
                 objCommand.CommandType = CommandType.Text
                 ' Exceptions are swallowed, so on failure the caller gets the empty DataSet
                 ' created above.

@@ -104,7 +104,7 @@ Public Class frm_EquityShareBreakup
                     Dim dr() As DataRow
                     ' The element name is placed inside single quotes in the filter, so it has to
                     ' match the Element column exactly.
-                    dr = Ds.Tables("Equity").Select("Element='" & Element & "'")
+                    dr = Ds.Tables("Equity").Select("ElementName='" & Element & "'")
 
                     If dr.Length > 0 Then
                         amount = CDbl(CheckNull(dr(0)("Amount"), "0"))
