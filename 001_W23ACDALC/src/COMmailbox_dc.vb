@@ -23,7 +23,9 @@ Public Class ComDetailMaster
     Public Sub New(ByVal CompID As Integer)
         Dim flag As Boolean = ConClass.CreateAccessConnection(DBPath, Dbtype, DBCompPwd, DBComp & CompID & RootDBPath)
         _constr = DBComp & CompID & RootDBPath
+        _CompID = CompID
     End Sub
+    Dim _CompID As Integer
 
     ''' <summary>
     ''' Whether it is called with True or False, the only state changed is the disposed flag, so a
@@ -325,8 +327,8 @@ Public Class ComDetailMaster
         Return Trno
     End Function
     ''' <summary>
-    ''' Returns a DataSet holding only the subCompnayName column of tblCompanyMaster, with the
-    ''' column name passed exactly as spelled here.
+    ''' Returns, in table Tbl_Main, the company's number of subsidiaries (MaxNoOfComp) as its
+    ''' company master row holds it.
     ''' </summary>
     Public Function GetNoOfSubComp() As DataSet
         Dim com As OleDbCommand
@@ -337,8 +339,9 @@ Public Class ComDetailMaster
         Try
             If CONVO23ACDB.Open = True Then
                 com = New OleDbCommand
-                query.Add("subCompnayName")
-                tbl.Add("tblCompanyMaster")
+                query.Add("SELECT SubsdiaryTotNo AS MaxNoOfComp FROM tblCompanyMaster WHERE Id = ?")
+                tbl.Add("Tbl_Main")
+                com.Parameters.AddWithValue("@Id", _CompID)
                 com.CommandType = CommandType.Text
                 ds_Query = CONVO23ACDB.GetDataSet(com, query, tbl)
             End If

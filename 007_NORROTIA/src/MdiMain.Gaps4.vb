@@ -37,8 +37,10 @@ Partial Class MdiMain
     End Property
     Friend Const csDisabled As Boolean = False
     Friend Const csEnabled As Boolean = True
-    Friend csEnabledA As Object
-    Friend csGenerateXml As Object
+    ' The form types the financial screens save and read their data under: the business details
+    ' (23ACA parameters, detailed profit and loss) and the AOC-4 financial statements.
+    Friend Const csEnabledA As String = "Telecom Business Details"
+    Friend Const csGenerateXml As String = "AOC-4"
     Friend Function ENVSChkValidate() As Object
         Return Nothing
     End Function
@@ -145,8 +147,13 @@ Partial Class MdiMain
     Friend Const rstrAdddesigmaster As String = ""
     Friend Const rstrAddFirmDetail As String = ""
     Friend Const rstrAddFirmDetailMap As String = ""
-    Friend Const rstrCheckSubComp As String = ""
-    Friend strBELocation As Object
+    Friend Const rstrCheckSubComp As String = "No subsidiary company is entered for this company. Enter the number of subsidiaries in the company master first."
+    ' The company worked on.
+    Friend ReadOnly Property strBELocation As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Const strMaxServerPath As String = ""
     Friend Const table_transfer As String = "Applicantmasterid"
     Friend Const tbldesigMaster As String = ""
