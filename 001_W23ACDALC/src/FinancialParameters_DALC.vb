@@ -45,6 +45,8 @@ Public Class FinancialParameters_DALC
                     ' Entities are written in list order inside one transaction. ID 0 means
                     ' insert, and any other ID means update of that row.
                     For Each objFinaparameter In alist_FinParameter
+                        ' A saved parameter is a live one (FlagN1 1) until deleteGetData clears it.
+                        objFinaparameter.FlagN1 = 1
                         If (objFinaparameter.ID = 0) Then
                             objCommand = New OleDb.OleDbCommand
                             If (GetInsertQuery(objFinaparameter, objCommand, DB_FinParams)) Then
@@ -109,15 +111,18 @@ Public Class FinancialParameters_DALC
                 ' The filter and table lists are matched by index, so each Add to one list must be
                 ' paired with an Add to the other in the same order. Quotes in the trimmed form
                 ' type are doubled.
-                List_WhereParam.Add(" Where FYear = " + FYear.ToString() + " and SupplementType='" & FrmType.Trim().Replace("'", "''") & "'" & " AND flagn1=1")
-                List_TabName.Add(DB_FinParams)
+                ' The screens read the form type's parameters as table data.
+                List_WhereParam.Add("SELECT * FROM " & DB_FinParams & " Where FYear = " + FYear.ToString() + " and FlagC2='" & FrmType.Trim().Replace("'", "''") & "'" & " AND flagn1=1")
+                List_TabName.Add("data")
                 List_WhereParam.Add(" Where FYear = " + FYear.ToString() + " and SupplementType='" & FrmType.Trim().Replace("'", "''") & "'" & " AND flagn1=1")
                 List_TabName.Add(DB_SpntReference)
                 ' Tag rows are filtered by year and flag only, not by form type.
                 List_WhereParam.Add(" Where FYear = " + FYear.ToString() + " AND flagn1=1")
                 List_TabName.Add(DB_FinTag)
-                List_WhereParam.Add("")
-                List_TabName.Add("")
+                ' The year's parameters of every form type, which the Excel sheet's checks read.
+                List_WhereParam.Add("SELECT * FROM " & DB_FinParams & " Where FYear = ? AND flagn1=1")
+                List_TabName.Add("SpecifyBreif")
+                objCommand.Parameters.AddWithValue("@FYear", FYear)
                 objCommand.CommandType = CommandType.Text
                 ' One GetDataSet call fills all the paired tables. If anything throws, the empty
                 ' DataSet created above is returned.
@@ -148,7 +153,7 @@ Public Class FinancialParameters_DALC
                     objCommand.CommandType = CommandType.Text
                     ' The extra flagn1=1 condition means rows already cleared are not counted
                     ' again.
-                    objCommand.CommandText = "UPDATE " + DB_FinParams + " SET FlagN1=0 " + " WHERE FYear = " + FYear.ToString() + " AND SupplementType = '" & FrmType.Trim().Replace("'", "''") & "'" & " AND flagn1=1"
+                    objCommand.CommandText = "UPDATE " + DB_FinParams + " SET FlagN1=0 " + " WHERE FYear = " + FYear.ToString() + " AND FlagC2 = '" & FrmType.Trim().Replace("'", "''") & "'" & " AND flagn1=1"
 
                     ' Zero rows changed counts as failure. A second call for the same year and
                     ' type therefore returns False and rolls back.

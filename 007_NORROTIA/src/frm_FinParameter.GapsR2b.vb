@@ -29,7 +29,7 @@ Partial Public Class frm_FinParameter
 
     ''' <summary>
     ''' One parameter entry of the sheet: column A flags the row (1), the caption goes in
-    ''' captionCol, F holds the record ID (-1 until a record is loaded) and G the tag the loads and
+    ''' captionCol, F holds the record ID (0, a new record, until a record is loaded) and G the tag the loads and
     ''' saves key on; the amount in E is open for entry when editable. amountCell and nextRow name
     ''' the entry's amount cell and the row after it, which the layout leaves free.
     ''' </summary>
@@ -40,7 +40,7 @@ Partial Public Class frm_FinParameter
             .Range(captionCol & row).Font.Bold = bold
             .Range(captionCol & row).Locked = True
             .Range("E" & row).Locked = Not editable
-            .Range("F" & row).Value = -1
+            .Range("F" & row).Value = 0
             .Range("G" & row).Value = tag
         End With
     End Sub

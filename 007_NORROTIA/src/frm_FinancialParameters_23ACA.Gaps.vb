@@ -8,7 +8,11 @@ Partial Class frm_FinancialParameters_23ACA
                 Return CLSCompny.c_CompId
             End Get
         End Property
-        Public Shared MsgTitle As Object
+        Public Shared ReadOnly Property MsgTitle As String
+            Get
+                Return M_APP_NAME
+            End Get
+        End Property
         Public Shared W_VerBal As Object
         ' The financial year worked on.
         Public Shared ReadOnly Property WorkingYear As Integer
@@ -23,7 +27,7 @@ Partial Class frm_FinancialParameters_23ACA
     ' The table FinancialParameter_BLL.GetData fills (FinancialParameters_DALC names it) and its
     ' columns; it brings no memo table, so the memo lookups stay skipped.
     Private NotInheritable Class cFinancialParameter
-        Friend Const Tablename As String = "Financial_Parameters"
+        Friend Const Tablename As String = "data"
         Friend Const TagName As String = "TagName"
         Friend Const ValueString As String = "Amount"
         Friend Const ID As String = "ID"

@@ -14,8 +14,9 @@ Partial Class frm_FinancialParameters_23ACA
             End Class
             Friend NotInheritable Class cFinancialParameter_ENT
                 Friend NotInheritable Class cFinancialParameter
-                    Friend Const FlagC1 As String = ""
-                    Friend Const FlagNum1 As String = ""
+                    ' The columns the save keys each entry on (its label's Tag) and stores its amount in.
+                    Friend Const FlagC1 As String = "TagName"
+                    Friend Const FlagNum1 As String = "Amount"
                     Friend Const ForeignExchangeGainorlossesinincomestatement As String = ""
                     Friend Const NetForeignExchangeGainorlosses As String = ""
                 End Class

@@ -98,7 +98,7 @@ Public Class frm_FinancialParameters_23ACA
                     fill_text(Me.lbl_grss_val_trans_related_parties.Tag.ToString(), Me.txt_grss_val_trans_related_parties)
                     fill_text(Me.lbl_band_debt_related_parties.Tag.ToString(), Me.txt_band_debt_related_parties)
                     fill_text(Me.lbl_income_forgn_curr.Tag.ToString(), Me.txt_income_forgn_curr)
-                    fill_text(Me.lbl_income_forgn_curr.Tag.ToString(), Me.txt_income_forgn_curr)
+                    fill_text(Me.lbl_expend_forgn_curr.Tag.ToString(), Me.txt_expend_forgn_curr)
 
                 End If
 

@@ -93,8 +93,8 @@ Friend NotInheritable Class MiV
         Friend Const [Form2] As String = ""
         Friend Const [Form5] As String = ""
         Friend Const [Form8] As String = ""
-        Friend Const [FormAOC4] As String = ""
-        Friend Const [FormECA4] As String = ""
+        Friend Const [FormAOC4] As String = MdiMain.csGenerateXml
+        Friend Const [FormECA4] As String = MdiMain.csEnabledA
         Friend Const [HasParameterDirectors] As String = ""
         Friend NotInheritable Class MenuOptions
             Friend Const [Create] As Integer = 0

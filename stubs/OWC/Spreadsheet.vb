@@ -113,9 +113,10 @@ Namespace Microsoft.Office.Interop.Owc11
 
         Public ReadOnly Property UsedRange As Range
             Get
-                If Cells0.Count = 0 Then Return New Range(Me, 1, 1, 1, 1, 0)
-                Return New Range(Me, Cells0.Keys.Min(Function(k) k.Row), Cells0.Keys.Min(Function(k) k.Col),
-                                 Cells0.Keys.Max(Function(k) k.Row), Cells0.Keys.Max(Function(k) k.Col), 0)
+                Dim keys = Cells0.Keys.Where(Function(k) k.Row > 0).ToList()
+                If keys.Count = 0 Then Return New Range(Me, 1, 1, 1, 1, 0)
+                Return New Range(Me, keys.Min(Function(k) k.Row), keys.Min(Function(k) k.Col),
+                                 keys.Max(Function(k) k.Row), keys.Max(Function(k) k.Col), 0)
             End Get
         End Property
 
@@ -531,6 +532,11 @@ Namespace Microsoft.Office.Interop.Owc11
         ''' <summary>"A1", "A1:B5", "$A$1", "B:B", "3:5" or "7" (a whole row).</summary>
         Friend Function Parse(sheet As Worksheet, text As String) As Range
             Dim parts As String() = text.Replace("$", "").Trim().Split(":"c)
+            ' Letters alone ("F") are no cell address but a defined name: one cell kept apart from
+            ' the grid's rows (row 0).
+            If parts.Length = 1 AndAlso parts(0).Length > 0 AndAlso parts(0).All(AddressOf Char.IsLetter) Then
+                Return New Range(sheet, 0, ColumnNumber(parts(0)), 0, ColumnNumber(parts(0)), 0)
+            End If
             Dim a = One(parts(0)), b = One(parts(parts.Length - 1))
             Dim r1 As Integer = If(a.Row = 0, 1, a.Row), r2 As Integer = If(b.Row = 0, MaxRow, b.Row)
             Dim c1 As Integer = If(a.Col = 0, 1, a.Col), c2 As Integer = If(b.Col = 0, MaxCol, b.Col)

@@ -81,8 +81,9 @@ Namespace Financial
             Return DirectCast(form.Controls.Find(name, True)(0), T)
         End Function
 
+        ' Clicks a button as the user does, also on a screen inside a main window the test does not show.
         Private Shared Sub Click(ByVal form As Control, ByVal name As String)
-            Field(Of Button)(form, name).PerformClick()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Field(Of Button)(form, name), {EventArgs.Empty})
             Settle(800)
         End Sub
 
@@ -174,6 +175,51 @@ Namespace Financial
             Assert.Equal("6200", Field(Of TextBox)(again, "txt_Tot_ClosCash_Old").Text)
             Click(again, "btn_next")
             Assert.Contains(gg_MdiMain.MdiChildren, Function(f) TypeOf f Is frm_DetailswrtCompaniesNew)
+        End Sub
+
+        <Fact>
+        Public Sub FinancialParameters23ACASaveOnceAndShowAgain()
+            ' The form type the business-details launchers pass (M9:262; M5:709's csEnabledA).
+            Dim frm As New frm_FinancialParameters_23ACA
+            frm.sendoption("Telecom Business Details")
+            Open(frm)
+            Field(Of TextBox)(frm, "txt_rent_paid").Text = "1500"
+            Click(frm, "btn_save")
+            Click(frm, "btn_save")
+            Assert.Equal(11, Rows("SELECT * FROM Financial_Parameters WHERE Fyear = 2023").Count)
+
+            Dim again As New frm_FinancialParameters_23ACA
+            again.sendoption("Telecom Business Details")
+            Open(again)
+            Assert.Equal(1500.0, CDbl(Field(Of TextBox)(again, "txt_rent_paid").Text))
+        End Sub
+
+        <Fact>
+        Public Sub FormatChooserOpensTheExcelParametersInTheMainWindowWhichSaveAndReload()
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim chooser As New frm_selectFormat
+            ' The option M5:650 passes (csGenerateXml) and U2:288 (MiV.Var.FormAOC4).
+            chooser.SendOption("AOC-4")
+            Open(chooser)
+            Field(Of RadioButton)(chooser, "rb_excel").Checked = True
+            Click(chooser, "btn_OK")
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinParameter)().Single()
+            m_UnderTest.Add(frm)
+            Dim sheet As Object = frm.Controls.Find("AxSpreadsheet1", True)(0)
+            sheet.ActiveSheet.Range("E34").Value = 7
+            Click(frm, "btn_save")
+            Dim count = Rows("SELECT * FROM Financial_Parameters").Count
+            Assert.True(count > 40)
+            Click(frm, "btn_save")
+            Assert.Equal(count, Rows("SELECT * FROM Financial_Parameters").Count)
+            Assert.Equal(7.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'Card_on_sub' AND FlagC2 = 'AOC-4'")(0)("Amount")))
+
+            Dim again As New frm_FinParameter
+            again.sendoption("AOC-4")
+            Open(again)
+            sheet = again.Controls.Find("AxSpreadsheet1", True)(0)
+            Assert.Equal("7", CStr(sheet.ActiveSheet.Range("E34").Value))
         End Sub
     End Class
 End Namespace
