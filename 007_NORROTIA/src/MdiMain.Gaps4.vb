@@ -40,8 +40,10 @@ Partial Class MdiMain
     End Property
     Friend Const csDisabled As Boolean = False
     Friend Const csEnabled As Boolean = True
-    Friend csEnabledA As Object
-    Friend csGenerateXml As Object
+    ' The form types the financial screens save and read their data under: the business details
+    ' (23ACA parameters, detailed profit and loss) and the AOC-4 financial statements.
+    Friend Const csEnabledA As String = "Telecom Business Details"
+    Friend Const csGenerateXml As String = "AOC-4"
     Friend Function ENVSChkValidate() As Object
         Return Nothing
     End Function
@@ -150,7 +152,8 @@ Partial Class MdiMain
     Friend Const rstrAdddesigmaster As String = "Add the designations first (designation master)."
     Friend Const rstrAddFirmDetail As String = "Add the auditor firm's details first."
     Friend Const rstrAddFirmDetailMap As String = "Map the auditor firm to the company first."
-    Friend Const rstrCheckSubComp As String = ""
+    Friend Const rstrCheckSubComp As String = "No subsidiary company is entered for this company. Enter the number of subsidiaries in the company master first."
+    ' The company worked on.
     Friend ReadOnly Property strBELocation As Integer
         Get
             Return CLSCompny.c_CompId
