@@ -68,14 +68,15 @@ Public Class FormINC29ParposedName
         From_BLL.Data_FormINC.Id = CLng(CheckNull(cntrl_nm.Tag, "0"))
         From_BLL.Data_FormINC.DataInput = cntrl_nm.Text
         From_BLL.Data_FormINC.TagValue = CStr(Cntrl_Name.Tag)
+        From_BLL.Data_FormINC.Fyear = FinYear
         ' GetData calls this once per field before SaveData calls Insert29.
         From_BLL.AddFormINC()
     End Sub
     Private Sub Get_INC29Data()
         If MastData_Set IsNot Nothing Then
-            If MastData_Set.Tables("SelectTable") IsNot Nothing Then
+            If MastData_Set.Tables("Tbl_27INC") IsNot Nothing Then
                 Dim DR() As DataRow
-                DR = MastData_Set.Tables("SelectTable").Select("Tag='DRCTR'")
+                DR = MastData_Set.Tables("Tbl_27INC").Select("TagValue='DRCTR'")
                 ' The client name is prefilled only when exactly one DRCTR row exists; zero rows,
                 ' or two or more, leave the box unchanged.
                 If DR.Length = 1 Then
@@ -86,15 +87,15 @@ Public Class FormINC29ParposedName
     End Sub
     Private Sub BindData(ByVal Cntrl_Name As Windows.Forms.Label, ByVal cntrl_nm As Windows.Forms.TextBox)
         If MastData_Set IsNot Nothing Then
-            If MastData_Set.Tables("SelectTable") IsNot Nothing Then
+            If MastData_Set.Tables("Tbl_27INC") IsNot Nothing Then
                 Dim DR() As DataRow
-                DR = MastData_Set.Tables("SelectTable").Select("Tag='" & Cntrl_Name.Tag & "'")
+                DR = MastData_Set.Tables("Tbl_27INC").Select("TagValue='" & CStr(Cntrl_Name.Tag).Replace("'", "''") & "'")
                 If DR.Length > 0 Then
                     ' Only the first matching row is used if several share the same Tag.
-                    cntrl_nm.Text = NullToString(DR(0)("DefaultData")).Trim
+                    cntrl_nm.Text = NullToString(DR(0)("DataInput")).Trim
                     ' Keeps the row id on the textbox so that the matching Get_INC29Data overload
                     ' can send it back on save.
-                    cntrl_nm.Tag = CheckNull(DR(0)("Con_Id_Cnt"), "0")
+                    cntrl_nm.Tag = CheckNull(DR(0)("Id"), "0")
                 End If
             End If
         End If
@@ -115,6 +116,7 @@ Public Class FormINC29ParposedName
             From_BLL.Data_FormINC.DataInput = 2
         End If
         From_BLL.Data_FormINC.TagValue = CStr(cntrl_nm.Tag)
+        From_BLL.Data_FormINC.Fyear = FinYear
         From_BLL.AddFormINC()
     End Sub
     ''' <summary>
@@ -124,16 +126,16 @@ Public Class FormINC29ParposedName
     ''' </summary>
     Private Sub BindData(ByVal cntrl_nm As Windows.Forms.Label, ByVal RDN As Windows.Forms.RadioButton, ByVal RDY As Windows.Forms.RadioButton)
         If MastData_Set IsNot Nothing Then
-            If MastData_Set.Tables("SelectTable") IsNot Nothing Then
+            If MastData_Set.Tables("Tbl_27INC") IsNot Nothing Then
                 Dim DR() As DataRow
-                DR = MastData_Set.Tables("SelectTable").Select("Tag='" & cntrl_nm.Tag & "'")
+                DR = MastData_Set.Tables("Tbl_27INC").Select("TagValue='" & CStr(cntrl_nm.Tag).Replace("'", "''") & "'")
                 If DR.Length > 0 Then
-                    If CheckNull(DR(0)("DefaultData"), "0") = 0 Then
+                    If CheckNull(DR(0)("DataInput"), "0") = 0 Then
                         RDN.Checked = True
-                    ElseIf CheckNull(DR(0)("DefaultData"), "0") = 1 Then
+                    ElseIf CheckNull(DR(0)("DataInput"), "0") = 1 Then
                         RDY.Checked = True
                     End If
-                    RDN.Tag = CheckNull(DR(0)("Con_Id_Cnt"), "0")
+                    RDN.Tag = CheckNull(DR(0)("Id"), "0")
                 End If
             End If
         End If

@@ -384,6 +384,7 @@ Public Class FormINC_29
         Catch ex As Exception
         End Try
         formNoINCBLL29.Data_FormINC.TagValue = sender.Tag
+        formNoINCBLL29.Data_FormINC.Fyear = FinYear
         ' Called once per field, after Id, DataInput and TagValue have been set on the shared
         ' Data_FormINC object.
         formNoINCBLL29.AddFormINC()
@@ -396,7 +397,7 @@ Public Class FormINC_29
     Private Sub SaveCheckBoxINC29(ByVal sender As System.Windows.Forms.Label, ByVal type1 As System.Windows.Forms.RadioButton, ByVal type2 As System.Windows.Forms.RadioButton)
         ' The row ID lives on the first button's Tag, where LoadCeckBoNoerYesINC29 stores it.
         ' Until then the Tag holds the caption text set in the designer.
-        formNoINCBLL29.Data_FormINC.Id = EncodeToString(type1.Tag, "0")
+        formNoINCBLL29.Data_FormINC.Id = Val(EncodeToString(type1.Tag, "0"))
         If type1.Checked Then
             formNoINCBLL29.Data_FormINC.DataInput = 5055
         ElseIf type2.Checked Then
@@ -405,6 +406,7 @@ Public Class FormINC_29
             formNoINCBLL29.Data_FormINC.DataInput = 0
         End If
         formNoINCBLL29.Data_FormINC.TagValue = sender.Tag
+        formNoINCBLL29.Data_FormINC.Fyear = FinYear
         formNoINCBLL29.AddFormINC()
     End Sub
     ''' <summary>
@@ -414,10 +416,10 @@ Public Class FormINC_29
     ''' </summary>
     Private Sub LoadCombosINC29(ByVal sender As System.Windows.Forms.Label, ByRef tmpcombo As WebControl.WebCombo)
         If Not ds Is Nothing Then
-            If Not ds.Tables("INC29") Is Nothing Then
+            If Not ds.Tables("Tbl_27INC") Is Nothing Then
                 Dim dtr() As DataRow
                 'φορτωνουμε τις τιμεσ του combo apo ton pinaka me entoli
-                dtr = ds.Tables("INC29").Select("TagValue='" & sender.Tag & "'")
+                dtr = ds.Tables("Tbl_27INC").Select("TagValue='" & sender.Tag & "'")
                 If dtr.Length > 0 Then
                     tmpcombo.Text = getComboTyposSxesis(EncodeToString(dtr(0).Item("DataInput"), ""))
                     tmpcombo.Tag = EncodeToString(dtr(0).Item("ID"), "0")
@@ -433,10 +435,10 @@ Public Class FormINC_29
     Private Sub LoadCeckBoNoerYesINC29(ByVal sender As System.Windows.Forms.Label, ByVal type1 As System.Windows.Forms.RadioButton, ByVal type2 As System.Windows.Forms.RadioButton)
 
         If Not ds Is Nothing Then
-            If Not ds.Tables("INC29") Is Nothing Then
+            If Not ds.Tables("Tbl_27INC") Is Nothing Then
                 Dim dtr() As DataRow
                 'φορτωνουμε τις τιμεσ του combo apo ton pinaka me entoli
-                dtr = ds.Tables("INC29").Select("TagValue='" & sender.Tag & "'")
+                dtr = ds.Tables("Tbl_27INC").Select("TagValue='" & sender.Tag & "'")
                 If dtr.Length > 0 Then
                     If EncodeToString(dtr(0).Item("DataInput"), "0") = 5055 Then
                         type1.Checked = True
@@ -475,7 +477,7 @@ Public Class FormINC_29
         Next
     End Sub
     ''' <summary>
-    ''' Rebuilds the grid from INC29_ARTICAL sorted by ID, putting ID, FlagCVar1 and DataInput into
+    ''' Rebuilds the grid from Tbl_27INCArtcls sorted by ID, putting ID, FlagC1 and DataInput into
     ''' columns 0 to 2. Each Rows.Add raises RowsAdded, which renumbers column 3.
     ''' </summary>
     Private Sub DisplaygrdArtical()
@@ -486,12 +488,12 @@ Public Class FormINC_29
         Dim numRows As Integer = 0
 
         If Not ds Is Nothing Then
-            If Not ds.Tables("INC29_ARTICAL") Is Nothing Then
+            If Not ds.Tables("Tbl_27INCArtcls") Is Nothing Then
                 Dim dtr As DataRow
-                For Each dtr In ds.Tables("INC29_ARTICAL").Select("", "ID")
+                For Each dtr In ds.Tables("Tbl_27INCArtcls").Select("", "ID")
                     grd_detailsArti.Rows.Add()
                     grd_detailsArti.Rows(numRows).Cells(0).Value = EncodeToString(dtr.Item("ID"), "0")
-                    grd_detailsArti.Rows(numRows).Cells(1).Value = EncodeToString(dtr.Item("FlagCVar1"), "")
+                    grd_detailsArti.Rows(numRows).Cells(1).Value = EncodeToString(dtr.Item("FlagC1"), "")
                     grd_detailsArti.Rows(numRows).Cells(2).Value = EncodeToString(dtr.Item("DataInput"), "")
                     numRows += 1
                 Next

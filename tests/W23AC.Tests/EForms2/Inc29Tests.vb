@@ -1,0 +1,59 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace EForms2
+    ''' <summary>The INC-29 screens, opened as their launchers (Mdimain.9) open them.</summary>
+    Public Class Inc29Tests
+        Inherits EFormTestBase
+
+        <Fact>
+        Public Sub Inc29SavesItsAnswersForTheYearAndShowsThemWhenReopened()
+            Dim f = Open(New FormINC_29)
+            f.SendOption()
+            Pump()
+            Field(Of WebControl.WebCombo)(f, "cmbmaindiv").SelectedIndex = 2
+            Field(Of RadioButton)(f, "rub_yes").Checked = True
+            Field(Of RadioButton)(f, "rub_wethN").Checked = True
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            f.Close()
+            Dim saved = Rows("SELECT Fyear, TagValue, DataInput FROM Tbl_27INC ORDER BY Id")
+            Assert.Equal(4, saved.Rows.Count)
+            Assert.All(saved.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2023.0, CDbl(r("Fyear"))))
+
+            Dim g = Open(New FormINC_29)
+            g.SendOption()
+            Pump()
+            Assert.Equal(2, Field(Of WebControl.WebCombo)(g, "cmbmaindiv").SelectedIndex)
+            Assert.True(Field(Of RadioButton)(g, "rub_yes").Checked)
+            Assert.True(Field(Of RadioButton)(g, "rub_wethN").Checked)
+        End Sub
+
+        <Fact>
+        Public Sub ProposedNameSavesForTheYearAndShowsItWhenReopened()
+            Dim f = Open(New FormINC29ParposedName)
+            f.Sendoption()
+            Pump()
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.Contains("other state language"))
+            Assert.Equal(0, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
+            Field(Of TextBox)(f, "Txt_prposed").Text = "Acme Widgets"
+            For Each n In {"rub_parmotorN", "rub_IncN", "rub_apporbalNo", "rub_basedN"}
+                Field(Of RadioButton)(f, n).Checked = True
+            Next
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            f.Close()
+            Dim saved = Rows("SELECT Fyear FROM Tbl_27INC")
+            Assert.Equal(14, saved.Rows.Count)
+            Assert.All(saved.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2023.0, CDbl(r("Fyear"))))
+
+            Dim g = Open(New FormINC29ParposedName)
+            g.Sendoption()
+            Pump()
+            Assert.Equal("Acme Widgets", Field(Of TextBox)(g, "Txt_prposed").Text)
+            Assert.True(Field(Of RadioButton)(g, "rub_IncN").Checked)
+        End Sub
+    End Class
+End Namespace
