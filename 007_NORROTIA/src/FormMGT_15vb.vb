@@ -551,6 +551,7 @@ Public Class FormMGT_15vb
         Dim F_Save As String
 
         F_Save = path3 & path4 & Date.Now.ToString("yyymmddhhmmss") & "_Form_MGT_15.pdf"
+        IO.Directory.CreateDirectory(path3 & path4)
         Application.DoEvents()
         Dim oForm2 As New frm_wait
         oForm2.Show()

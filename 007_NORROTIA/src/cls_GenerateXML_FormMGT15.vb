@@ -90,7 +90,7 @@ Public Class cls_GenerateXML_FormMGT15
     Public Function Validate() As Boolean
         getData()
 
-        Return False
+        Return _ErrorSummary.Count = 0
     End Function
     ''' <summary>
     ''' Resolves a system-lookup rule name to text. The name is trimmed and lowercased, then

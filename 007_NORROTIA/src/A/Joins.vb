@@ -66,9 +66,9 @@ Namespace Global.A
             End Get
         End Property
 
-        ''' <summary>The financial year (April to March) that today falls in, named by its first year.</summary>
+        ''' <summary>The financial year worked on (April to March, named by its first year), as the year choice set it.</summary>
         Friend Function GetFyear() As Integer
-            Return If(Date.Today.Month >= 4, Date.Today.Year, Date.Today.Year - 1)
+            Return NORROTIA.FinYear
         End Function
 
         Friend ReadOnly Property vvc As String

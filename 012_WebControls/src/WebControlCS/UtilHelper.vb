@@ -40,13 +40,13 @@ Namespace WebControlCS
             Return NullToValue(value, defaultValue)
         End Function
 
-        ''' <summary>The value, or the default when it is missing; a default that names a type ("String", "Double" ...) gives that type's empty value.</summary>
+        ''' <summary>The value, or the default when it is missing; a default that names a type ("String", "Double" ...) or its kind code ("S" text, "O"/"E" number) gives that type's empty value.</summary>
         Public Shared Function CheckNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             If TypeOf defaultValue Is String Then
                 Select Case CStr(defaultValue).Trim().ToLower()
-                    Case "string"
+                    Case "string", "s"
                         Return NullToValue(value, "")
-                    Case "double", "integer", "int", "long", "decimal", "single", "number"
+                    Case "double", "integer", "int", "long", "decimal", "single", "number", "o", "e"
                         Return NullToValue(value, 0)
                 End Select
             End If
