@@ -95,7 +95,7 @@ Partial Public Class FORMDPT_3
     ''' <summary>
     ''' Saving runs only when aapn returns True; otherwise the click does nothing.
     ''' </summary>
-    Private Sub bsimpan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSIMPAN.Click
+    Private Sub bsimpan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSIMPAN.Click, btn_save.Click
         If aapn() Then
             SimpanData()
         End If

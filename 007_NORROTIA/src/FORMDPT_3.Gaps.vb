@@ -125,10 +125,23 @@ Partial Class FORMDPT_3
     Friend n67586e98fad27da0b9968bc0 As Object
     Friend Const NAME_ELEMENT As String = ""
     Friend ne77b9a9ae9e30b0dbdb6f510 As Object
+    ' The session the form works in: the program name, the company and the financial year worked on.
     Friend NotInheritable Class oLGSX
-        Public Const AppTitle As String = ""
-        Public Const SLoginId As String = ""
-        Public Const Year As String = ""
+        Public Shared ReadOnly Property AppTitle As String
+            Get
+                Return M_APP_NAME
+            End Get
+        End Property
+        Public Shared ReadOnly Property SLoginId As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
+        Public Shared ReadOnly Property Year As Integer
+            Get
+                Return FinYear
+            End Get
+        End Property
     End Class
     Friend Function Pesan(ByVal id As Object) As String
         ' Hidden-value text lookup: plain stand-in, gives "" for every id.

@@ -65,7 +65,8 @@ Partial Class cls_GenerateXML_FormDPT3
     Friend MaturedInterestdeposits As Object
     Friend securitiesdeposits As Object
     Friend DataType_Decimal As Object
-    Friend MasterTableName_XmlStructure As Object
+    ' The layout table the structure lookup returns.
+    Friend MasterTableName_XmlStructure As String = "TempData_FormDpt3"
     Friend position As Object
     Friend NotInheritable Class ADRID
         Public Shared Trim As Object

@@ -85,6 +85,12 @@ Namespace EForms2
             Return DirectCast(form.Controls.Find(name, True)(0), T)
         End Function
 
+        ''' <summary>A control the screen's designer creates without a name, read from its field.</summary>
+        Protected Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
+            Dim p = form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            Return DirectCast(p.GetValue(form), T)
+        End Function
+
         ''' <summary>Rows of a table in the temp database.</summary>
         Protected Function Rows(ByVal sql As String, Optional ByVal db As String = "CompositionLayer.mdb") As DataTable
             Dim dt As New DataTable
