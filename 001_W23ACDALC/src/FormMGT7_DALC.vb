@@ -16,6 +16,8 @@ Partial Public Class FormMGT7_DALC
         MyBase.New(compId)
         _CompId = compId
         strConnection = DatabaseSetup.DBComp & compId & ModuleConstants.AcExtension
+        ' The reads and deletes below open their own connection under this name, as FormMBP1_DALC registers it.
+        ConClass.CreateAccessConnection(DatabaseSetup.DBPath, ModuleConstants.DBServer, DatabaseSetup.DBCompPwd, strConnection)
     End Sub
     Public Sub GetMGT7Qry(Optional ByVal Id As Integer = 0)
         Dim str_Id As String = ""

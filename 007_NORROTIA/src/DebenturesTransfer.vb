@@ -270,8 +270,8 @@ Public Class DebenturesTransfer
 
         If Not DataDebTransfer Is Nothing Then
 
-            If DataDebTransfer.Tables("Debenture_Transfer") IsNot Nothing Then
-                For Each row As DataRow In DataDebTransfer.Tables("Debenture_Transfer").Rows
+            If DataDebTransfer.Tables("tbl_FormMGT7_debenture") IsNot Nothing Then
+                For Each row As DataRow In DataDebTransfer.Tables("tbl_FormMGT7_debenture").Rows
 
                     Try
                         ' A Regdate of 0 or null leaves the date cell blank instead of writing a
@@ -421,11 +421,11 @@ Public Class DebenturesTransfer
 
         Else
             If Not DataDebTransfer Is Nothing Then
-                If DataDebTransfer.Tables("Debenture_Transfer") IsNot Nothing Then
-                    If DataDebTransfer.Tables("Debenture_Transfer").Rows.Count > 0 Then
+                If DataDebTransfer.Tables("tbl_FormMGT7_debenture") IsNot Nothing Then
+                    If DataDebTransfer.Tables("tbl_FormMGT7_debenture").Rows.Count > 0 Then
 
                         ' Only rows tagged with the current year count as existing data.
-                        rows = DataDebTransfer.Tables("Debenture_Transfer").Select("FlagN1=" + rowNumber.ToString())
+                        rows = DataDebTransfer.Tables("tbl_FormMGT7_debenture").Select("FlagN1=" + rowNumber.ToString())
                         If rows.Length > 0 Then
                             Dim res As DialogResult = MessageBox.Show("Are You Sure You Want to Overwrite the Existing Data", Util.UserCaptionInfo, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
                             If res = Windows.Forms.DialogResult.Yes Then
@@ -469,9 +469,9 @@ Public Class DebenturesTransfer
 
         If Not DataDebTransfer Is Nothing Then
 
-            If DataDebTransfer.Tables("Debenture_Transfer") IsNot Nothing Then
+            If DataDebTransfer.Tables("tbl_FormMGT7_debenture") IsNot Nothing Then
 
-                If DataDebTransfer.Tables("Debenture_Transfer").Rows.Count > 0 Then
+                If DataDebTransfer.Tables("tbl_FormMGT7_debenture").Rows.Count > 0 Then
 
                     mgt7BLL = New W23ACBLL.MGT7
 

@@ -7,7 +7,12 @@ Partial Public Class FormNoINC
     Private Const gs_SS_ID As String = ""
     Private Const Table4 As String = ""
     Private Const Nilai As String = ""
-    Private Const DebetUserName As String = ""
+    ' The save passes this as the company id: the company worked on.
+    Private ReadOnly Property DebetUserName As Integer
+        Get
+            Return CompanyID
+        End Get
+    End Property
     Private Const INFO_INPUT_DATA_SUCCESS As String = ""
     Private Const DebetHeader As String = ""
 End Class

@@ -5135,3 +5135,12 @@ CREATE TABLE [Tbl_MstrForm_INC] (
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0
 );
+
+-- The MGT-7 debenture transfers are saved in tbl_debenturetranfer with the financial year in FlagN1;
+-- the data layer reads and deletes them as tbl_FormMGT7_Debenture by FY.
+DROP TABLE [tbl_FormMGT7_Debenture];
+CREATE VIEW [tbl_FormMGT7_Debenture] AS SELECT *, [FlagN1] AS [FY], [FlagN1] AS [fyear] FROM [tbl_debenturetranfer];
+CREATE TRIGGER [tbl_FormMGT7_Debenture_Delete] INSTEAD OF DELETE ON [tbl_FormMGT7_Debenture]
+BEGIN
+  DELETE FROM [tbl_debenturetranfer] WHERE [Id] = OLD.[Id];
+END;

@@ -55,5 +55,15 @@ Namespace EForms2
             Assert.Equal("Acme Widgets", Field(Of TextBox)(g, "Txt_prposed").Text)
             Assert.True(Field(Of RadioButton)(g, "rub_IncN").Checked)
         End Sub
+
+        <Fact>
+        Public Sub CertificateOfNoIncSavesForTheCompanyWorkedOn()
+            Dim f As New FormNoINC
+            f.SendOption()
+            Open(f)
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            Assert.Single(m_Closed)
+        End Sub
     End Class
 End Namespace
