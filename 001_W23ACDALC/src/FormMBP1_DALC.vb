@@ -288,7 +288,7 @@ Public Class FormMBP1_DALC
                 String_tables.Add("tbl_CompDtls")
                 String_values.Add("CompDtls")
                 String_tables.Add("tbl_Directors")
-                String_values.Add("Directors")
+                String_values.Add(tblDIR_Directormas)
 
                 String_tables.Add("select * from tbl_CMP_Master ")
                 String_values.Add("cb_ListOfCompanies")

@@ -137,6 +137,17 @@
         End Set
     End Property
 
+    ''' <summary>The financial year the notice is filed for, which CheckRecordExist counts by (position 11).</summary>
+    Private _Flag_n2 As Integer = 0
+    Public Property Flag_n2() As Integer
+        Get
+            Return _Flag_n2
+        End Get
+        Set(ByVal value As Integer)
+            _Flag_n2 = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' Returns the property at Pvt_Position as a boxed Object. Positions outside 0 to 10 yield
     ''' Nothing.
@@ -167,6 +178,8 @@
                 Return FlagN2
             Case 10
                 Return DelFlag
+            Case 11
+                Return Flag_n2
         End Select
 
     End Function
@@ -199,6 +212,8 @@
                 Return System.Data.OleDb.OleDbType.Double
             Case 10
                 Return System.Data.OleDb.OleDbType.Double
+            Case 11
+                Return System.Data.OleDb.OleDbType.Integer
 
         End Select
     End Function
@@ -231,6 +246,8 @@
                 Return "FlagN2"
             Case 10
                 Return "DelFlag"
+            Case 11
+                Return "Flag_n2"
         End Select
     End Function
 

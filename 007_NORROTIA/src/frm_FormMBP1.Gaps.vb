@@ -4,26 +4,27 @@ Partial Class frm_FormMBP1
     Private COUNTRY_NAME As Object
     Private DIRECTOR_ADDRESS As Object
     Private DIRECTOR_ID As Object
-    Private DIRECTOR_ID_FLAG_N4 As Object
-    Private DIRECTOR_LAST_NAME As Object
-    Private DIRECTOR_MIDDLE_NAME As Object
-    Private DIRECTOR_NAME As Object
-    Private DIRECTOR_NAME_FLAG_N2 As Object
+    Private DIRECTOR_ID_FLAG_N4 As String = "cnt="
+    Private DIRECTOR_LAST_NAME As String = "LName"
+    Private DIRECTOR_MIDDLE_NAME As String = "MName"
+    Private DIRECTOR_NAME As String = "FName"
+    Private DIRECTOR_NAME_FLAG_N2 As String = "cnt="
     Private DIR_CITY As Object
-    Private DIR_DIN As Object
+    Private DIR_DIN As String = "DIN"
     Private DIR_DISTRICT As Object
     Private DIR_PRESENT_PIN As Object
-    Private Function GetFormID() As Object
-        Return Nothing
+    ' The financial year worked on: the notices are kept and counted per year.
+    Private Function GetFormID() As Integer
+        Return FinYear
     End Function
     Private IsDemo As Object
-    Private TABLE_DATE As Object
-    ' A table name the code hides: a plain stand-in holding "".
-    Private TABLE_DIRECTOR_DETAILS As String = ""
-    Private TABLE_FLAG_N1 As Object
-    Private TABLE_INDICATE_NAME As Object
-    Private TABLE_MAIN_ID As Object
-    Private TABLE_PLACE As Object
+    Private TABLE_DATE As String = "DateOfForm"
+    ' The directors, under the name the MBP-1 master data holds them.
+    Private TABLE_DIRECTOR_DETAILS As String = "DirectorMas"
+    Private TABLE_FLAG_N1 As String = "FlagN1"
+    Private TABLE_INDICATE_NAME As String = "FlagC2"
+    Private TABLE_MAIN_ID As String = "ID"
+    Private TABLE_PLACE As String = "Place"
     Private TABLE_STATE_NAME As Object
     Friend NotInheritable Class UtilsStrings
         ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
@@ -40,18 +41,17 @@ Partial Class frm_FormMBP1
             Return Nothing
         End Function
     End Class
-    Private XMLCURRENCY_DEFAULT_VALUE As Object
-    ' A table name the code hides: a plain stand-in holding "".
-    Private XMLTABLE_FORM12_Audit As String = ""
+    Private XMLCURRENCY_DEFAULT_VALUE As Integer = 0
+    ' The saved notice and its rows, under the names the data layer returns them.
+    Private XMLTABLE_FORM12_Audit As String = "tbl_FormMbp1_2"
     ' A table name the code hides: a plain stand-in holding "".
     Private XMLTABLE_FORM32_DIRECTOR_DETAILS As String = ""
-    ' A table name the code hides: a plain stand-in holding "".
-    Private XMLTABLE_FORM32_OTHER_DETAILS As String = ""
+    Private XMLTABLE_FORM32_OTHER_DETAILS As String = "tbl_FormMBP1"
     ' The name of the table this list is read from is a name the code hides: a plain stand-in holding "".
     Private XMLTABLE_FORM35_Audit As String = ""
     ' A table name the code hides: a plain stand-in holding "".
     Private XMLTABLE_FORM35_DIRECTOR_DETAILS As String = ""
-    Private XMLTEXTBOX_DEFAULT_LENGTH As Object
-    Private XML_DATE_MMM_Format As Object
+    Private XMLTEXTBOX_DEFAULT_LENGTH As String = ""
+    Private XML_DATE_MMM_Format As String = "dd-MMM-yyyy"
     Private objCompany As Object
 End Class

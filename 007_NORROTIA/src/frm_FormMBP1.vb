@@ -295,7 +295,7 @@ Public Class frm_FormMBP1
         Else
             Dim i As Integer = 0
             ' Row loop; the first row with a blank name or CIN ends the function with False.
-            For i = 0 To Me.grd_NoticeDetails.Rows.Count - 1
+            For i = 0 To Me.grd_NoticeDetails.Rows.Count - 2
                 If Me.grd_NoticeDetails.Rows(i).Cells(0).Value.ToString.Trim.Length = 0 Then
                     Dim _rm As New DialogResult
                     _rm = MessageBox.Show("Name of Companies should not be empty", msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -353,7 +353,7 @@ Public Class frm_FormMBP1
     ''' </summary>
     Private Sub AddFormMBP1List()
         Dim i As Integer
-        For i = 0 To Me.grd_NoticeDetails.Rows.Count - 1
+        For i = 0 To Me.grd_NoticeDetails.Rows.Count - 2
             _FormMBP1BLL.Data_FormMBP1.ID = CLng(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(4).Value, XMLCURRENCY_DEFAULT_VALUE))
             _FormMBP1BLL.Data_FormMBP1.NameOfCompany = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(0).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.Data_FormMBP1.NatureOfInterest = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(2).Value, XMLTEXTBOX_DEFAULT_LENGTH))
@@ -385,6 +385,7 @@ Public Class frm_FormMBP1
         _FormMBP1BLL.Data_FormMBP1_2.FlagC2 = Me.txt_Address.Text
         _FormMBP1BLL.Data_FormMBP1_2.FrmType = _tit
         _FormMBP1BLL.Data_FormMBP1_2.FlagN1 = _formid
+        _FormMBP1BLL.Data_FormMBP1_2.Flag_n2 = _formid
         _FormMBP1BLL.AddFormMBP1_2_List()
     End Sub
 
@@ -432,16 +433,16 @@ Public Class frm_FormMBP1
                         Dim idx As Integer = 0
                         For idx = 0 To tmpDtr.Length - 1
                             Dim p As Integer = Me.grd_NoticeDetails.Rows.Add
-                            Me.grd_NoticeDetails.Rows(idx).Cells(0).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("NAME_OF_INC"), XMLTEXTBOX_DEFAULT_LENGTH)
-                            Me.grd_NoticeDetails.Rows(idx).Cells(1).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("CIN"), XMLTEXTBOX_DEFAULT_LENGTH)
-                            Me.grd_NoticeDetails.Rows(idx).Cells(2).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("INTEREST_NATURE"), XMLTEXTBOX_DEFAULT_LENGTH)
+                            Me.grd_NoticeDetails.Rows(idx).Cells(0).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("NameOfCompany"), XMLTEXTBOX_DEFAULT_LENGTH)
+                            Me.grd_NoticeDetails.Rows(idx).Cells(1).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("Shareholding"), XMLTEXTBOX_DEFAULT_LENGTH)
+                            Me.grd_NoticeDetails.Rows(idx).Cells(2).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("NatureOfInterest"), XMLTEXTBOX_DEFAULT_LENGTH)
                             ' A null CHNG_INTEREST falls back to XMLCURRENCY_DEFAULT_VALUE before
                             ' NumberToDate converts it.
-                            _ChangeDate = WebControlCS.UtilHelper.NumberToDate(CDec(UtilsStrings.NullToValue(tmpDtr(idx).Item("CHNG_INTEREST"), XMLCURRENCY_DEFAULT_VALUE)))
+                            _ChangeDate = WebControlCS.UtilHelper.NumberToDate(CDec(UtilsStrings.NullToValue(tmpDtr(idx).Item("DateIntrstChanged"), XMLCURRENCY_DEFAULT_VALUE)))
                             Dim tmpDate As String = _ChangeDate.ToString(XML_DATE_MMM_Format)
                             Me.grd_NoticeDetails.Rows(idx).Cells(3).Value = tmpDate
-                            Me.grd_NoticeDetails.Rows(idx).Cells(4).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("cnt"), XMLTEXTBOX_DEFAULT_LENGTH)
-                            Me.grd_NoticeDetails.Rows(idx).Cells(5).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("FLAG_C1"), XMLTEXTBOX_DEFAULT_LENGTH)
+                            Me.grd_NoticeDetails.Rows(idx).Cells(4).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("ID"), XMLTEXTBOX_DEFAULT_LENGTH)
+                            Me.grd_NoticeDetails.Rows(idx).Cells(5).Value = UtilsStrings.NullToValue(tmpDtr(idx).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH)
                         Next
                     End If
                 End If
@@ -458,7 +459,7 @@ Public Class frm_FormMBP1
                         ' Selects the director by display text; the saved FLAG_N1 value is the
                         ' director id passed to GetDirectorName.
                         Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_FLAG_N1), "0")))
-                        Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item("FLAG_C1"), XMLTEXTBOX_DEFAULT_LENGTH))
+                        Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Address.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_INDICATE_NAME), XMLTEXTBOX_DEFAULT_LENGTH))
                     End If
                 End If
@@ -647,7 +648,7 @@ Public Class frm_FormMBP1
                         Me.dtp_Date.Checked = True
                         Me.dtp_Date.Value = CDate(WebControlCS.UtilHelper.NumberToDate(tmpDtr(0).Item(TABLE_DATE)))
                         Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_FLAG_N1), "0")))
-                        Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item("FLAG_C1"), XMLTEXTBOX_DEFAULT_LENGTH))
+                        Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Address.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_INDICATE_NAME), XMLTEXTBOX_DEFAULT_LENGTH))
                         If Not _ds_Dirdetails Is Nothing Then
                             If Not _ds_Dirdetails.Tables(XMLTABLE_FORM32_OTHER_DETAILS) Is Nothing Then
@@ -659,17 +660,17 @@ Public Class frm_FormMBP1
                                         _flg = True
                                         _reporttypeFormat = "Overview of Companies by the Auditor"
                                         Dim p As Integer = Me.grd_NoticeDetails.Rows.Add
-                                        Me.grd_NoticeDetails.Rows(vq).Cells(0).Value = UtilsStrings.NullToValue(Rows.Item("NAME_OF_INC"), XMLTEXTBOX_DEFAULT_LENGTH)
-                                        Me.grd_NoticeDetails.Rows(vq).Cells(1).Value = UtilsStrings.NullToValue(Rows.Item("CIN"), XMLTEXTBOX_DEFAULT_LENGTH)
-                                        Me.grd_NoticeDetails.Rows(vq).Cells(2).Value = UtilsStrings.NullToValue(Rows.Item("INTEREST_NATURE"), XMLTEXTBOX_DEFAULT_LENGTH)
+                                        Me.grd_NoticeDetails.Rows(vq).Cells(0).Value = UtilsStrings.NullToValue(Rows.Item("NameOfCompany"), XMLTEXTBOX_DEFAULT_LENGTH)
+                                        Me.grd_NoticeDetails.Rows(vq).Cells(1).Value = UtilsStrings.NullToValue(Rows.Item("Shareholding"), XMLTEXTBOX_DEFAULT_LENGTH)
+                                        Me.grd_NoticeDetails.Rows(vq).Cells(2).Value = UtilsStrings.NullToValue(Rows.Item("NatureOfInterest"), XMLTEXTBOX_DEFAULT_LENGTH)
                                         ' The stored change date is converted the same way as in
                                         ' fillCoMBP1andSKM1oldform, so both load paths show
                                         ' identical text.
-                                        _ChangeDate = WebControlCS.UtilHelper.NumberToDate(CDec(UtilsStrings.NullToValue(Rows.Item("CHNG_INTEREST"), XMLCURRENCY_DEFAULT_VALUE)))
+                                        _ChangeDate = WebControlCS.UtilHelper.NumberToDate(CDec(UtilsStrings.NullToValue(Rows.Item("DateIntrstChanged"), XMLCURRENCY_DEFAULT_VALUE)))
                                         Dim tmpDate As String = _ChangeDate.ToString(XML_DATE_MMM_Format)
                                         Me.grd_NoticeDetails.Rows(vq).Cells(3).Value = tmpDate
                                         Me.grd_NoticeDetails.Rows(vq).Cells(4).Value = UtilsStrings.NullToValue(Rows.Item("cnt"), XMLTEXTBOX_DEFAULT_LENGTH)
-                                        Me.grd_NoticeDetails.Rows(vq).Cells(5).Value = UtilsStrings.NullToValue(Rows.Item("FLAG_C1"), XMLTEXTBOX_DEFAULT_LENGTH)
+                                        Me.grd_NoticeDetails.Rows(vq).Cells(5).Value = UtilsStrings.NullToValue(Rows.Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH)
                                         vq = vq + 1
                                     Next
                                 End If

@@ -3948,9 +3948,9 @@ CREATE TABLE [tbl_FormMBP1] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] TEXT COLLATE NOCASE,
-  [FlagN2] TEXT COLLATE NOCASE,
-  [FlagN3] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [FlagN4] DOUBLE DEFAULT 0,
   [FlagN5] DOUBLE DEFAULT 0
 );
@@ -5144,3 +5144,7 @@ CREATE TRIGGER [tbl_FormMGT7_Debenture_Delete] INSTEAD OF DELETE ON [tbl_FormMGT
 BEGIN
   DELETE FROM [tbl_debenturetranfer] WHERE [Id] = OLD.[Id];
 END;
+
+-- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
+CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
+CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
