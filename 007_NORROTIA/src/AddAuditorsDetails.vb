@@ -458,7 +458,9 @@ Public Class AddAuditorsDetails
         Dim arrRemoveRows As New ArrayList
         Dim intRowNo As Integer = CInt(e + 1)
         d_start = grd_finacialyear.Rows(CInt(e)).Cells(2).Value
-        Dim y As Integer = d_start.Date.Year
+        ' The rows after this one start with the next financial year: the April after a start date
+        ' from April on, the coming April for a January-March start.
+        Dim y As Integer = If(d_start.Date.Month > 3, d_start.Date.Year + 1, d_start.Date.Year)
         Dim startdate As DateTime
 
         For index As Integer = y To SystemInformation.GetYear
