@@ -3948,9 +3948,9 @@ CREATE TABLE [tbl_FormMBP1] (
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
   [FlagC5] TEXT COLLATE NOCASE,
-  [FlagN1] TEXT COLLATE NOCASE,
-  [FlagN2] TEXT COLLATE NOCASE,
-  [FlagN3] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0,
   [FlagN4] DOUBLE DEFAULT 0,
   [FlagN5] DOUBLE DEFAULT 0
 );
@@ -5127,3 +5127,27 @@ CREATE TABLE [YearMaster] (
 -- CompanyPeople
 -- The companies under the names the company list reads (frm_CompMasterList).
 CREATE VIEW [CompanyMain] AS SELECT id AS Id, id AS CompanyId, CompanyName, DisplayName AS UniqueName, NULL AS GroupId FROM comaster;
+-- EForms2
+CREATE TABLE [Tbl_MstrForm_INC] (
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Fyear] DOUBLE DEFAULT 0,
+  [DataInput] TEXT COLLATE NOCASE,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
+);
+
+-- The MGT-7 debenture transfers are saved in tbl_debenturetranfer with the financial year in FlagN1;
+-- the data layer reads and deletes them as tbl_FormMGT7_Debenture by FY.
+DROP TABLE [tbl_FormMGT7_Debenture];
+CREATE VIEW [tbl_FormMGT7_Debenture] AS SELECT *, [FlagN1] AS [FY], [FlagN1] AS [fyear] FROM [tbl_debenturetranfer];
+CREATE TRIGGER [tbl_FormMGT7_Debenture_Delete] INSTEAD OF DELETE ON [tbl_FormMGT7_Debenture]
+BEGIN
+  DELETE FROM [tbl_debenturetranfer] WHERE [Id] = OLD.[Id];
+END;
+
+-- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
+CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
+CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
