@@ -52,9 +52,9 @@ Public Class frm_Resolutiontype
         Me.txt_NodeName.Text = ""
         Me.btn_Save.Text = "&Save"
         If DS_ResolutionTypeMas IsNot Nothing Then
-            If DS_ResolutionTypeMas.Tables("tblresolutiontype") IsNot Nothing Then
+            If DS_ResolutionTypeMas.Tables("ResolutionTypeMas") IsNot Nothing Then
                 Me.lvw_templist.Items.Clear()
-                For Each DR_ResolutionTypeMas As DataRow In DS_ResolutionTypeMas.Tables("tblresolutiontype").Rows
+                For Each DR_ResolutionTypeMas As DataRow In DS_ResolutionTypeMas.Tables("ResolutionTypeMas").Rows
                     ' Only leading spaces are trimmed here; LoadData trims the trailing ones. For
                     ' example, "  Board " shows as "Board " and loads into the text box as
                     ' "Board".
@@ -126,12 +126,12 @@ Public Class frm_Resolutiontype
 
         CheckResolutionType = False
         If DS_ResolutionTypeMas IsNot Nothing Then
-            If DS_ResolutionTypeMas.Tables("tblresolutiontype") IsNot Nothing Then
+            If DS_ResolutionTypeMas.Tables("ResolutionTypeMas") IsNot Nothing Then
                 ' Single quotes are doubled so the name can sit inside the filter expression. The
                 ' ID condition leaves out the row being edited. For example, while editing ID 3
                 ' named "Special", typing "Special" matches only row 3, which is excluded, so it
                 ' is not a duplicate. A new entry has ID 0, so it is compared against every row.
-                Dim DR_ResolutionTypeMasList() As DataRow = DS_ResolutionTypeMas.Tables("tblresolutiontype").Select("ResName ='" & CStr(Me.txt_NodeName.Text.Trim).Replace("'", "''") & "' AND ID <>" & CStr(int_TempID))
+                Dim DR_ResolutionTypeMasList() As DataRow = DS_ResolutionTypeMas.Tables("ResolutionTypeMas").Select("ResName ='" & CStr(Me.txt_NodeName.Text.Trim).Replace("'", "''") & "' AND ID <>" & CStr(int_TempID))
                 int_Rowcnt = DR_ResolutionTypeMasList.Length
                 If int_Rowcnt > 0 Then
                     CheckResolutionType = True

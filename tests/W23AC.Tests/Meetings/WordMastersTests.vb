@@ -1,0 +1,33 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace Meetings
+    ''' <summary>The masters frmWrdAutomation opens (create, SendOption, show, as its menu does).</summary>
+    Public Class WordMastersTests
+        Inherits MeetingsHarness
+
+        <Fact>
+        Public Sub ResolutionTypeSavesListsRefusesDuplicateUpdatesAndDeletes()
+            Dim f = Shown(New frm_Resolutiontype)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "Board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Equal({"Board"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Run(f, "LoadData")
+            Field(Of TextBox)(f, "txt_NodeName").Text = "Special"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim again = Shown(New frm_Resolutiontype)
+            again.SendOption()
+            list = Field(Of ListView)(again, "lvw_templist")
+            Assert.Equal({"Special"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(again, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
+    End Class
+End Namespace
