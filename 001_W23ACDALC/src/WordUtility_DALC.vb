@@ -575,6 +575,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -721,6 +722,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -1114,6 +1116,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -1733,6 +1736,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -1933,6 +1937,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()

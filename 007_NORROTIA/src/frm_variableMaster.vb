@@ -79,15 +79,15 @@ Public Class frm_variableMaster
         ' When the DataSet or its table is missing, the old list items are kept and only
         ' RefreshGridView runs.
         If Not mdsDesigner Is Nothing Then
-            If Not mdsDesigner.Tables("tbl_designer") Is Nothing Then
+            If Not mdsDesigner.Tables("DesignerMas") Is Nothing Then
                 Me.lvw_varlist.Items.Clear()
 
                 ' An empty filter selects every row; the second argument sorts them by FName.
-                Dim MDRArr As DataRow() = mdsDesigner.Tables("tbl_designer").Select(String.Empty, "FName")
+                Dim MDRArr As DataRow() = mdsDesigner.Tables("DesignerMas").Select(String.Empty, "FName")
                 For Each mdr In MDRArr
-                    litem = Me.lvw_varlist.Items.Add(CStrIFNotNull(mdr("FName")))
+                    litem = Me.lvw_varlist.Items.Add(CStrIFNotNull(mdr("FDisplaytxt")))
+                    litem.SubItems.Add(CStrIFNotNull(mdr("Id")))
                     litem.SubItems.Add(GetTextBoxType(CInt(CIntIfNotNull(mdr("FieldCntrlType")))))
-                    litem.SubItems.Add(CStrIFNotNull(mdr("TYPE")))
                 Next
             End If
         End If
@@ -100,12 +100,12 @@ Public Class frm_variableMaster
     ''' </summary>
     Private Function GetTextBoxType(ByVal index As Integer) As String
         Select Case index
-            Case 3
+            Case 1
                 Return "TextBox"
             Case 2
-                Return "CheckBox"
-            Case 1
                 Return "Label"
+            Case 3
+                Return "CheckBox"
         End Select
     End Function
     Private Sub RefreshControl()
@@ -155,10 +155,10 @@ Public Class frm_variableMaster
     Private Function IsNew() As Boolean
         Dim mblnret As Boolean = CBool(0)
         If Not mdsDesigner Is Nothing Then
-            If Not mdsDesigner.Tables("tbl_designer") Is Nothing Then
+            If Not mdsDesigner.Tables("DesignerMas") Is Nothing Then
                 ' Single quotes are doubled for the Select filter syntax; for example, O'Neil with
                 ' Id 0 becomes FName='O''Neil' AND Id<>0.
-                Dim MDRArr As DataRow() = mdsDesigner.Tables("tbl_designer").Select("FName='" & Me.txt_name.Text.Trim.Replace("'", "''") & "' AND Id<>" & mSelectedDesignerID)
+                Dim MDRArr As DataRow() = mdsDesigner.Tables("DesignerMas").Select("FName='#" & Me.txt_name.Text.Trim.Replace("'", "''") & "#' AND Id<>" & mSelectedDesignerID)
                 If MDRArr.Length > 0 Then
                     mblnret = CBool(1)
                 End If
@@ -219,8 +219,8 @@ Public Class frm_variableMaster
 
         Dim strRTVal As String = ""
         If Not mdsDesigner Is Nothing Then
-            If Not mdsDesigner.Tables("tbl_designer") Is Nothing Then
-                Dim MDRArr As DataRow() = mdsDesigner.Tables("tbl_designer").Select("ID=" & Me.mSelectedDesignerID)
+            If Not mdsDesigner.Tables("DesignerMas") Is Nothing Then
+                Dim MDRArr As DataRow() = mdsDesigner.Tables("DesignerMas").Select("ID=" & Me.mSelectedDesignerID)
                 If MDRArr.Length > 0 Then
                     strRTVal = CStrIFNotNull(MDRArr(0)("FBookmarkName"))
                 End If

@@ -29,5 +29,25 @@ Namespace Meetings
             Field(Of Button)(again, "btn_Delete").PerformClick()
             Assert.Empty(list.Items)
         End Sub
+
+        <Fact>
+        Public Sub VariableMasterSavesListsRefusesDuplicateAndUpdates()
+            Dim f = Shown(New frm_variableMaster)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_name").Text = "Total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Field(Of TextBox)(f, "txt_name").Text = "total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_varlist")
+            Assert.Equal({"Total"}, Texts(list, 0))
+            Assert.Equal({"TextBox"}, Texts(list, 2))
+            list.Items(0).Selected = True
+            Run(f, "CopytextbOxValue")
+            Field(Of TextBox)(f, "txt_name").Text = "Grand Total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Dim again = Shown(New frm_variableMaster)
+            again.SendOption()
+            Assert.Equal({"Grand Total"}, Texts(Field(Of ListView)(again, "lvw_varlist"), 0))
+        End Sub
     End Class
 End Namespace
