@@ -47,8 +47,7 @@ Public Class frm_VariableFormatSetting
         FillTimeFormatCombo(cmb_time)
     End Sub
     ''' <summary>
-    ''' Rows are read by position: row 0 gives Format_Id, row 1 the text case, row 2 the date
-    ''' pattern and row 3 the time pattern.
+    ''' The saved row gives its ID, the text case, the date pattern and the time pattern.
     ''' </summary>
     Private Sub FillFormatSetting()
         Dim ds As DataSet
@@ -58,12 +57,12 @@ Public Class frm_VariableFormatSetting
         m_WordUtilBll = New WordUtility_BLL
         ds = m_WordUtilBll.GetDataFormatSetting
         If IsNothing(ds) = False Then
-            If ds.Tables("Data_FormatSetting") Is Nothing = False Then
-                If ds.Tables("Data_FormatSetting").Rows.Count > 0 Then
-                    m_IntFormatId = CInt(CheckDBNull(ds.Tables("Data_FormatSetting").Rows(0)("Format_Id"), enumObjectType.IntType))
-                    ' FormatFor 0, 1 and 2 map to upper, lower and camel case. Any other value
+            If ds.Tables("FormatSetting") Is Nothing = False Then
+                If ds.Tables("FormatSetting").Rows.Count > 0 Then
+                    m_IntFormatId = CInt(CheckDBNull(ds.Tables("FormatSetting").Rows(0)("ID"), enumObjectType.IntType))
+                    ' The text case 0, 1 and 2 maps to upper, lower and camel case. Any other value
                     ' leaves the text combo as it was.
-                    Dim StringFormat As Object = CheckDBNull(ds.Tables("Data_FormatSetting").Rows(1)("FormatFor"), enumObjectType.IntType)
+                    Dim StringFormat As Object = CheckDBNull(ds.Tables("FormatSetting").Rows(0)("txtformat"), enumObjectType.IntType)
                     If (StringFormat = 0) Then
                         cmb_string.Text = "Upper Case"
                     ElseIf (StringFormat = 1) Then
@@ -73,8 +72,8 @@ Public Class frm_VariableFormatSetting
                     End If
                     ' The combo text is today's date formatted with the stored pattern under
                     ' en-US, so the wording does not depend on the machine's culture.
-                    cmb_Date.Text = Date.Now.Date.ToString(CheckDBNull(ds.Tables("Data_FormatSetting").Rows(2)("FormatFormula"), enumObjectType.StrType), Cultur)
-                    cmb_time.Text = Date.Now.ToString(CheckDBNull(ds.Tables("Data_FormatSetting").Rows(3)("FormatFormula"), enumObjectType.StrType), Cultur)
+                    cmb_Date.Text = Date.Now.Date.ToString(CheckDBNull(ds.Tables("FormatSetting").Rows(0)("dateformat"), enumObjectType.StrType), Cultur)
+                    cmb_time.Text = Date.Now.ToString(CheckDBNull(ds.Tables("FormatSetting").Rows(0)("timeformat"), enumObjectType.StrType), Cultur)
                 End If
             End If
         End If

@@ -49,5 +49,21 @@ Namespace Meetings
             again.SendOption()
             Assert.Equal({"Grand Total"}, Texts(Field(Of ListView)(again, "lvw_varlist"), 0))
         End Sub
+
+        <Fact>
+        Public Sub FormatSettingSavesAndComesBackOnReopen()
+            Dim f = Shown(New frm_VariableFormatSetting)
+            Field(Of ComboBox)(f, "cmb_string").SelectedIndex = 1
+            Field(Of ComboBox)(f, "cmb_Date").SelectedIndex = 0
+            Field(Of ComboBox)(f, "cmb_time").SelectedIndex = 2
+            Dim time = Field(Of ComboBox)(f, "cmb_time").Text
+            Dim day = Field(Of ComboBox)(f, "cmb_Date").Text
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.True(f.IsDisposed)
+            Dim again = Shown(New frm_VariableFormatSetting)
+            Assert.Equal("Lower Case", Field(Of ComboBox)(again, "cmb_string").Text)
+            Assert.Equal(day, Field(Of ComboBox)(again, "cmb_Date").Text)
+            Assert.Equal(time, Field(Of ComboBox)(again, "cmb_time").Text)
+        End Sub
     End Class
 End Namespace
