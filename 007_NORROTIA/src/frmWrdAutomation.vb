@@ -37,7 +37,7 @@ Partial Public Class frmWrdAutomation
 
     End Sub
     Private Sub frmWrdAutomation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        formCollection.frmWrdAutomation = Me
     End Sub
 
     ''' <summary>

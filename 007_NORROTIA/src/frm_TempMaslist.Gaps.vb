@@ -3,7 +3,12 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_TempMaslist
     Friend NotInheritable Class frm_menu
-        Public Shared DockPanel1 As Object
+        ' The drafting window's docking panel (frmWrdAutomation), where opened templates dock.
+        Public Shared ReadOnly Property DockPanel1 As WeifenLuo.WinFormsUI.DockPanel
+            Get
+                Return vsm.DockPanel
+            End Get
+        End Property
     End Class
     Friend frm_right As frm_Panelmain
     Friend NotInheritable Class M
@@ -15,14 +20,15 @@ Partial Class frm_TempMaslist
     Friend from_toob As frm_TempBookmark
     Friend frm_leftMinut As frm_PanelleftMinut
     Friend frm_Rright As frm_RightPanel
-    ' The table and columns WordUtility_DAL's GetTemplateMasterlist returns (select * from TemplateMas).
+    ' The table and columns WordUtility_DAL's GetTemplateMasterlist returns (select * from TemplateMas;
+    ' TemplateMas.TemplateName is saved in the column TempName).
     Friend Const TABLE_W23AC_WORD_TEMPLATE_MASTER As String = "TemplateMas"
     ' A stored value as list text: Nothing and DBNull give "".
     Friend Function DDUW(ByVal value As Object) As String
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
         Return CStr(value)
     End Function
-    Friend Const COLUMN_TemplateName As String = "TemplateName"
+    Friend Const COLUMN_TemplateName As String = "TempName"
     Friend Const COLUMN_FlagN3 As String = "FlagN3"
     Friend Sub VUDL(ParamArray args() As Object)
     End Sub

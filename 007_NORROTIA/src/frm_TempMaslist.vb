@@ -324,7 +324,7 @@ Public Class frm_TempMaslist
         If Not DS_MTemplate Is Nothing Then
             If Not DS_MTemplate.Tables(TABLE_W23AC_WORD_TEMPLATE_MASTER) Is Nothing Then
 
-                Dim dt_Acc() As DataRow = DS_MTemplate.Tables(TABLE_W23AC_WORD_TEMPLATE_MASTER).Select(COLUMN_TemplateName & " ='" & txt_Name.Text.Trim.Replace("'", "''") & "' and " & COLUMN_ID & "!=" & IDselect)
+                Dim dt_Acc() As DataRow = DS_MTemplate.Tables(TABLE_W23AC_WORD_TEMPLATE_MASTER).Select(COLUMN_TemplateName & " ='" & txt_Name.Text.Trim.Replace("'", "''") & "' and " & COLUMN_ID & "<>" & IDselect)
 
                 If dt_Acc.Length > 0 Then
                     ch = True

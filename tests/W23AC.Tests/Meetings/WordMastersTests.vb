@@ -65,5 +65,28 @@ Namespace Meetings
             Assert.Equal(day, Field(Of ComboBox)(again, "cmb_Date").Text)
             Assert.Equal(time, Field(Of ComboBox)(again, "cmb_time").Text)
         End Sub
+
+        <Fact>
+        Public Sub DraftingTemplateListAddsRefusesDuplicateRenamesAndDeletes()
+            Dim f = Shown(New frm_TempMaslist)
+            f.SendOption("DBF")
+            Field(Of TextBox)(f, "txt_Name").Text = "Notice"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Field(Of TextBox)(f, "txt_Name").Text = "notice"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Equal({"Notice"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_update").PerformClick()
+            Field(Of TextBox)(f, "txt_Name").Text = "Agenda"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim again = Shown(New frm_TempMaslist)
+            again.SendOption("DBF")
+            list = Field(Of ListView)(again, "lvw_templist")
+            Assert.Equal({"Agenda"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(again, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
     End Class
 End Namespace
