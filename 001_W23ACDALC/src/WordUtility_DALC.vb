@@ -767,6 +767,7 @@ Public Class WordUtility_DALC
                         If (DatabaseSetup.GetInsertQuery(templ_masID, lc_objcmd, "TemplateMas")) Then
                             If (obj_mem_conobj.ExecuteNonQuery(lc_objcmd) > 0) Then
                                 new_ID = DatabaseSetup.GetNewInsertedID(obj_mem_conobj, "TemplateMas")
+                                lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED
                                 For Each lc_TemplateNodeData In alist_TemplateNode
                                     lc_objcmd = New OleDbCommand
                                     ' Every node, including one with a non-zero ID, is

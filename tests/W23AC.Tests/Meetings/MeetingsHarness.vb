@@ -16,6 +16,7 @@ Namespace Meetings
         Private ReadOnly m_OldPath As String
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Protected m_UnderTest As New List(Of Form)
+        Protected m_Messages As New List(Of String)
 
         Public Sub New()
             m_Folder = Path.Combine(Path.GetTempPath(), "Meetings_" & Guid.NewGuid().ToString("N"))
@@ -49,6 +50,8 @@ Namespace Meetings
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) Then
+                    Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                    m_Messages.Add(f.GetType().Name & ": " & If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                     Dim yes As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK")
                     If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                 End If

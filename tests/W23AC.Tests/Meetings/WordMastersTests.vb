@@ -88,5 +88,42 @@ Namespace Meetings
             Field(Of Button)(again, "btn_Delete").PerformClick()
             Assert.Empty(list.Items)
         End Sub
+
+        <Fact>
+        Public Sub MinutesListsTemplateTypesSavesRefusesDuplicateUpdatesAndDeletes()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim t = Shown(New frm_TempMaslist)
+            t.SendOption("DBF")
+            Field(Of TextBox)(t, "txt_Name").Text = "Board Minutes"
+            Field(Of Button)(t, "btn_add").PerformClick()
+            Dim f = Shown(New frm_Minutes)
+            f.SendOption()
+            Dim types = Field(Of ComboBox)(f, "cmb_Temptype")
+            Assert.Equal({"Board Minutes"}, types.Items.Cast(Of String)())
+            types.SelectedIndex = 0
+            Field(Of TextBox)(f, "txt_Name").Text = "First meeting"
+            Field(Of TextBox)(f, "txt_Description").Text = "Acme"
+            Field(Of DateTimePicker)(f, "dtp_minutedate").Checked = True
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.Equal("", String.Join("|", m_Messages.Where(Function(m) m.StartsWith("MessageBox"))))
+            f = Shown(New frm_Minutes)
+            f.SendOption()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Contains("First meeting", Texts(list, 0))
+            Field(Of ComboBox)(f, "cmb_Temptype").SelectedIndex = 0
+            Field(Of TextBox)(f, "txt_Name").Text = "first MEETING"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "First meeting").Selected = True
+            Field(Of Button)(f, "btn_editRecord").PerformClick()
+            Assert.Equal("Board Minutes", Field(Of ComboBox)(f, "cmb_Temptype").Text)
+            Field(Of TextBox)(f, "txt_Name").Text = "Second meeting"
+            Field(Of DateTimePicker)(f, "dtp_minutedate").Checked = True
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.Equal({"Board Minutes", "Second meeting"}, Texts(list, 0).OrderBy(Function(s) s))
+            list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Second meeting").Selected = True
+            Field(Of Button)(f, "btn_Delete").PerformClick()
+            Assert.Equal({"Board Minutes"}, Texts(list, 0))
+        End Sub
     End Class
 End Namespace
