@@ -91,8 +91,8 @@ Public Class frm_ResolMaster
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the type pick list from the database. Each row puts Name in the item text and
-    ''' ResolutionType_ID in sub-item 1, which SearchListCondition reads back. If the set or table
+    ''' Rebuilds the type pick list from the database. Each row puts ResName in the item text and
+    ''' ID in sub-item 1, which SearchListCondition reads back. If the set or table
     ''' is missing, the old items stay.
     ''' </summary>
     Private Sub FillResType()
@@ -100,13 +100,13 @@ Public Class frm_ResolMaster
         _RestypeSet = __resno_BLL.GetResolutionTypeMas()
         __resno_BLL = Nothing
         If _RestypeSet IsNot Nothing Then
-            If _RestypeSet.Tables("ResolutionType_MAS") IsNot Nothing Then
+            If _RestypeSet.Tables("ResolutionTypeMas") IsNot Nothing Then
                 lvw_restype.Items.Clear()
                 Dim _Itm As ListViewItem
                 Dim _Col As DataRow
-                For Each _Col In _RestypeSet.Tables("ResolutionType_MAS").Rows
-                    _Itm = lvw_restype.Items.Add(NullToString(_Col("Name")))
-                    _Itm.SubItems.Add(NullToString(_Col("ResolutionType_ID")))
+                For Each _Col In _RestypeSet.Tables("ResolutionTypeMas").Rows
+                    _Itm = lvw_restype.Items.Add(NullToString(_Col("ResName")))
+                    _Itm.SubItems.Add(NullToString(_Col("ID")))
                 Next
 
             End If
@@ -115,16 +115,16 @@ Public Class frm_ResolMaster
     End Sub
 
     ''' <summary>
-    ''' Looks up a type name in the cached types. For ptrID 5 the filter is "ResolutionType_ID=5",
-    ''' and the first match's Name is returned. An unknown ID gives "".
+    ''' Looks up a type name in the cached types. For ptrID 5 the filter is "ID=5",
+    ''' and the first match's ResName is returned. An unknown ID gives "".
     ''' </summary>
     Private Function GetResolutionTypeNameById(ByVal ptrID As Integer) As String
         Dim pResolutionTypeName As String = ""
         If _RestypeSet IsNot Nothing Then
-            If _RestypeSet.Tables("ResolutionType_MAS") IsNot Nothing Then
-                Dim _resSet() As DataRow = _RestypeSet.Tables("ResolutionType_MAS").Select("ResolutionType_ID=" & ptrID)
+            If _RestypeSet.Tables("ResolutionTypeMas") IsNot Nothing Then
+                Dim _resSet() As DataRow = _RestypeSet.Tables("ResolutionTypeMas").Select("ID=" & ptrID)
                 If _resSet.Length > 0 Then
-                    pResolutionTypeName = NullToString(_resSet(0)("Name"))
+                    pResolutionTypeName = NullToString(_resSet(0)("ResName"))
                 End If
             End If
         End If
@@ -132,8 +132,8 @@ Public Class frm_ResolMaster
     End Function
 
     ''' <summary>
-    ''' Lists every cached resolution. Each row gets four cells: sub-item 0 Name, 1
-    ''' ResolutionType_ID, 2 Heading, 3 Flag1_C. Retitle, EditResolution and btn_Delete_Click read
+    ''' Lists every cached resolution. Each row gets four cells: sub-item 0 ResName, 1
+    ''' ID, 2 heading (Flag_C1), 3 type (TypeMasId). Retitle, EditResolution and btn_Delete_Click read
     ''' cells by these positions.
     ''' </summary>
     Private Sub FillResolution_Mas()
@@ -143,12 +143,12 @@ Public Class frm_ResolMaster
             If _ResMasterSet.Tables("ResolutionMas") IsNot Nothing Then
                 lvw_ResMaster.Items.Clear()
                 For Each _Col In _ResMasterSet.Tables("ResolutionMas").Rows
-                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Col("Name")))
-                    _Itm.SubItems.Add(NullToString(_Col("ResolutionType_ID")))
-                    _Itm.SubItems.Add(NullToString(_Col("Heading")))
-                    ' A blank Flag1_C still adds an empty cell, so sub-item 3 exists on every row.
-                    If NullToString(_Col("Flag1_C")).Trim.Length > 0 Then
-                        _Itm.SubItems.Add(NullToString(_Col("Flag1_C")))
+                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Col("ResName")))
+                    _Itm.SubItems.Add(NullToString(_Col("ID")))
+                    _Itm.SubItems.Add(NullToString(_Col("Flag_C1")))
+                    ' A blank type still adds an empty cell, so sub-item 3 exists on every row.
+                    If NullToString(_Col("TypeMasId")).Trim.Length > 0 Then
+                        _Itm.SubItems.Add(NullToString(_Col("TypeMasId")))
                     Else
                         _Itm.SubItems.Add("")
                     End If
@@ -161,7 +161,7 @@ Public Class frm_ResolMaster
 
     ''' <summary>
     ''' Same layout as FillResolution_Mas, but it keeps only one type's rows. For Typ 4 the filter
-    ''' is "ResolutionType_ID=4"; a type with no rows leaves the list empty.
+    ''' is "TypeMasId=4"; a type with no rows leaves the list empty.
     ''' </summary>
     Private Sub FillResolutionMaster(ByVal Typ As Integer)
         If _ResMasterSet IsNot Nothing Then
@@ -169,15 +169,15 @@ Public Class frm_ResolMaster
                 lvw_ResMaster.Items.Clear()
                 Dim _Itm As ListViewItem
                 Dim _Col As DataRow
-                Dim _resSet() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("ResolutionType_ID=" & Typ)
+                Dim _resSet() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("TypeMasId=" & Typ)
                 Dim n As Integer
                 For n = 0 To _resSet.Length - 1
                     _Col = _resSet(n)
-                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Col("Name")))
-                    _Itm.SubItems.Add(NullToString(_Col("ResolutionType_ID")))
-                    _Itm.SubItems.Add(NullToString(_Col("Heading")))
-                    If NullToString(_Col("Flag1_C")).Trim.Length > 0 Then
-                        _Itm.SubItems.Add(NullToString(_Col("Flag1_C")))
+                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Col("ResName")))
+                    _Itm.SubItems.Add(NullToString(_Col("ID")))
+                    _Itm.SubItems.Add(NullToString(_Col("Flag_C1")))
+                    If NullToString(_Col("TypeMasId")).Trim.Length > 0 Then
+                        _Itm.SubItems.Add(NullToString(_Col("TypeMasId")))
                     Else
                         _Itm.SubItems.Add("")
                     End If
@@ -189,7 +189,7 @@ Public Class frm_ResolMaster
     End Sub
 
     ''' <summary>
-    ''' Filters by type and sorts by Name. Each row has three cells, and the third holds Typ rather
+    ''' Filters by type and sorts by ResName. Each row has three cells, and the third holds Typ rather
     ''' than the heading.
     ''' </summary>
     Private Sub FillResolMaster800(ByVal Typ As Integer)
@@ -198,12 +198,12 @@ Public Class frm_ResolMaster
                 lvw_ResMaster.Items.Clear()
                 Dim _Itm As ListViewItem
                 Dim _Drow As DataRow
-                Dim _resSet() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("ResolutionType_ID=" & Typ, "Name")
+                Dim _resSet() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("TypeMasId=" & Typ, "ResName")
                 Dim n As Integer
                 For n = 0 To _resSet.Length - 1
                     _Drow = _resSet(n)
-                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Drow("Name")))
-                    _Itm.SubItems.Add(NullToString(_Drow("ResolutionType_ID")))
+                    _Itm = lvw_ResMaster.Items.Add(NullToString(_Drow("ResName")))
+                    _Itm.SubItems.Add(NullToString(_Drow("ID")))
                     _Itm.SubItems.Add(Typ)
                 Next
 
@@ -256,8 +256,8 @@ Public Class frm_ResolMaster
     ''' <summary>
     ''' Copies the selected row into the edit boxes and relabels Save. _resolMasterID is set before
     ''' txt_Name changes, so txt_Name_TextChanged skips its mirroring when the ID is non-zero. The
-    ''' heading is then set explicitly, so the stored heading wins either way. Both IDs come from
-    ''' sub-item 1.
+    ''' heading is then set explicitly, so the stored heading wins either way. The ID comes from
+    ''' sub-item 1, the type from sub-item 3.
     ''' </summary>
     Private Sub Retitle()
         If lvw_ResMaster.SelectedItems.Count > 0 Then
@@ -265,8 +265,8 @@ Public Class frm_ResolMaster
             _resolMasterID = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(1).Text, "0"))
             txt_Name.Text = lvw_ResMaster.SelectedItems(0).SubItems(0).Text
             txt_heading.Text = lvw_ResMaster.SelectedItems(0).SubItems(2).Text
-            _resol_typeId = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(1).Text, "0"))
-            txt_restype.Text = Me.GetResolutionTypeNameById(CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(1).Text, "0")))
+            _resol_typeId = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(3).Text, "0"))
+            txt_restype.Text = Me.GetResolutionTypeNameById(CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(3).Text, "0")))
             btn_Save.Text = "Edit Resolution"
             _Editmode = False
         Else
@@ -280,10 +280,10 @@ Public Class frm_ResolMaster
     Private Function GetResolutionTypeName(ByVal ptrID As Integer) As String
         Dim pResolutionTypeName As String = ""
         If _RestypeSet IsNot Nothing Then
-            If _RestypeSet.Tables("ResolutionType_MAS") IsNot Nothing Then
-                Dim _resSet() As DataRow = _RestypeSet.Tables("ResolutionType_MAS").Select("ResolutionType_ID=" & ptrID)
+            If _RestypeSet.Tables("ResolutionTypeMas") IsNot Nothing Then
+                Dim _resSet() As DataRow = _RestypeSet.Tables("ResolutionTypeMas").Select("ID=" & ptrID)
                 If _resSet.Length > 0 Then
-                    pResolutionTypeName = NullToString(_resSet(0)("Name"))
+                    pResolutionTypeName = NullToString(_resSet(0)("ResName"))
                 End If
             End If
         End If
@@ -425,14 +425,14 @@ Public Class frm_ResolMaster
 
     ''' <summary>
     ''' Checks the cached set, not the database. Single quotes are doubled so the filter stays
-    ''' valid: O'Brien becomes Name='O''Brien'. "ID&lt;&gt;" leaves out the record being edited, and
+    ''' valid: O'Brien becomes ResName='O''Brien'. "ID&lt;&gt;" leaves out the record being edited, and
     ''' a new entry uses ID&lt;&gt;0.
     ''' </summary>
     Private Function NameExist() As Boolean
         Dim gom As Boolean = False
         If _ResMasterSet IsNot Nothing Then
             If _ResMasterSet.Tables("ResolutionMas") IsNot Nothing Then
-                Dim n() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("Name='" & txt_Name.Text.Trim.Replace("'", "''") & "' and ID<>" & _resolMasterID)
+                Dim n() As DataRow = _ResMasterSet.Tables("ResolutionMas").Select("ResName='" & txt_Name.Text.Trim.Replace("'", "''") & "' and ID<>" & _resolMasterID)
                 If n.Length > 0 Then
                     gom = True
                 End If
@@ -450,13 +450,13 @@ Public Class frm_ResolMaster
         Dim c(-1) As Byte
         If _resolMasterID > 0 Then
             Dim __bl As Object = New W23ACBLL.WordUtility_BLL
-            Dim ds As DataSet = __bl.GetResolutionMas(_resolMasterID)
+            Dim ds As DataSet = __bl.GetResolutionMasById(_resolMasterID)
             __bl = Nothing
             If ds IsNot Nothing Then
                 If ds.Tables("ResolutionMas") IsNot Nothing Then
                     Dim n() As DataRow = ds.Tables("ResolutionMas").Select("ID=" & _resolMasterID)
                     If n.Length > 0 Then
-                        c = DirectCast(n(0)("ResolutionData"), Byte())
+                        c = DirectCast(n(0)("ResData"), Byte())
                     End If
                 End If
             End If

@@ -125,5 +125,44 @@ Namespace Meetings
             Field(Of Button)(f, "btn_Delete").PerformClick()
             Assert.Equal({"Board Minutes"}, Texts(list, 0))
         End Sub
+
+        <Fact>
+        Public Sub ResolutionMasterSavesUnderItsTypeRefusesDuplicateUpdatesAndDeletes()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim t = Shown(New frm_Resolutiontype)
+            t.SendOption()
+            Field(Of TextBox)(t, "txt_NodeName").Text = "Board"
+            Field(Of Button)(t, "btn_Save").PerformClick()
+            Dim f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            Dim types = Field(Of ListView)(f, "lvw_restype")
+            Assert.Equal({"Board"}, Texts(types, 0))
+            Field(Of TextBox)(f, "txt_restype").Text = "Bo"
+            types.Items(0).Selected = True
+            Run(f, "SearchListCondition")
+            Field(Of TextBox)(f, "txt_Name").Text = "Appoint auditor"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.True(f.IsDisposed)
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_Name").Text = "appoint AUDITOR"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_ResMaster")
+            Assert.Equal({"Appoint auditor"}, Texts(list, 0))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_Update").PerformClick()
+            Assert.Equal("Board", Field(Of TextBox)(f, "txt_restype").Text)
+            Field(Of TextBox)(f, "txt_Name").Text = "Appoint director"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            list = Field(Of ListView)(f, "lvw_ResMaster")
+            Assert.Equal({"Appoint director"}, Texts(list, 0))
+            Assert.Equal({"Appoint auditor"}, Texts(list, 2))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
     End Class
 End Namespace
