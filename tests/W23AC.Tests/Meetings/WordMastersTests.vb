@@ -164,5 +164,19 @@ Namespace Meetings
             Field(Of Button)(f, "btn_Delete").PerformClick()
             Assert.Empty(list.Items)
         End Sub
+
+        ' FrmSpecial, Frm_ordnarey, Deed and Agreement list these folders beside the exe and hand the
+        ' chosen file to Word.
+        <Theory>
+        <InlineData("SPECIALS", "SPECIAL RESOLUTION")>
+        <InlineData("TEMPLATES", "ORDINARY RESOLUTION")>
+        <InlineData("ORF", "DEED")>
+        <InlineData("Files", "AGREEMENT")>
+        Public Sub DraftingFoldersShipADocumentWordOpens(ByVal folder As String, ByVal heading As String)
+            Dim files = IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
+            Assert.Single(files)
+            Dim word As New Microsoft.Office.Interop.Word.Application
+            Assert.StartsWith(heading, word.Documents.Open(CObj(files(0))).Content.Text)
+        End Sub
     End Class
 End Namespace
