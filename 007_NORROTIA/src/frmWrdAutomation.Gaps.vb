@@ -8,6 +8,12 @@ Partial Class frmWrdAutomation
         Public Shared objfrmExtractMinut As frm_ExtractMinutBM
         Public Shared DocWrdEditor1 As Object
     End Class
+    ''' <summary>The company worked on, whose board meetings the lists opened here show.</summary>
+    Friend ReadOnly Property cn_Status As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     ''' <summary>The company and year the board-meeting documents are looked up for.</summary>
     Friend NotInheritable Class Web23ACBLL
         Friend NotInheritable Class BoardMeeting_Word_Property

@@ -1,27 +1,33 @@
 ' Members that the pieces of frm_ExportList use and no piece declares, written from their callers.
-' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
-' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_ExportList
     Friend NotInheritable Class PublicProcedure
-        Public Shared Function CenterScreen(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Sub CenterScreen(ByVal frm As Form)
+            frm.StartPosition = FormStartPosition.CenterScreen
+        End Sub
+        Public Shared Function NullToString(ByVal value As Object) As String
+            Return NullHelpers.NullToString(value)
         End Function
-        Public Shared Function NullToString(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Shared Function Nz(ParamArray args() As Object) As String
-            Return ""
+        ' The value, or the default when it is Nothing, DBNull or empty.
+        Public Shared Function Nz(ByVal value As Object, ByVal defaultValue As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse CStr(value) = "" Then Return defaultValue
+            Return value
         End Function
     End Class
     Friend NotInheritable Class PublicVariable
         Public Shared frmExtractMinutBM As Object
-        Public Const frmMain As String = ""
+        ' The drafting window the minutes editor opens in (its MDI parent).
+        Public Shared ReadOnly Property frmMain As frmWrdAutomation
+            Get
+                Return formCollection.frmWrdAutomation
+            End Get
+        End Property
     End Class
     Friend NotInheritable Class wsConst
-        Public Const CDT_Date As String = "CDT_Date"
-        Public Const CDT_Meet_ID As String = "CDT_Meet_ID"
-        Public Const CDT_Place As String = "CDT_Place"
-        Public Const CDT_Table As String = "CDT_Table"
-        Public Const CDT_Time As String = "CDT_Time"
+        ' The table BoardMeeting_Word_DALC's search returns and its columns.
+        Public Const CDT_Date As String = "BoardMeeting_Date"
+        Public Const CDT_Meet_ID As String = "Id"
+        Public Const CDT_Place As String = "BoardMeeting_Place"
+        Public Const CDT_Table As String = "BoardMeeting"
+        Public Const CDT_Time As String = "BoardMeeting_Time"
     End Class
 End Class

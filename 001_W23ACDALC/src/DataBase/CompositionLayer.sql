@@ -5123,3 +5123,9 @@ CREATE TABLE [YearMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [fromdate] DATETIME
 );
+
+-- Meetings
+-- The board meetings frm_BoardMeetingList and frm_ExportList list: date, time and place.
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Date] INT DEFAULT 0;
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;

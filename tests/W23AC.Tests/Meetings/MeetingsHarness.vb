@@ -74,6 +74,17 @@ Namespace Meetings
             Return target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, args.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(target, args)
         End Function
 
+        ' Runs SQL on the company database through ConClass (rows no reachable screen writes).
+        Protected Shared Sub Exec(ByVal sql As String)
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "brasatia", DatabaseSetup.DBCompPwd, "MeetingsTest")
+            Dim con As Object = New ConClass("MeetingsTest")
+            Dim cmd As Object = Activator.CreateInstance(GetType(ConClass).Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+            cmd.CommandText = sql
+            con.Open()
+            con.ExecuteNonQuery(cmd)
+            con.Close()
+        End Sub
+
         Protected Shared Function Texts(ByVal list As ListView, ByVal column As Integer) As List(Of String)
             Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(column).Text).ToList()
         End Function

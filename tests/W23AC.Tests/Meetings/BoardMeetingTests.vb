@@ -1,0 +1,48 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace Meetings
+    ''' <summary>The board-meeting screens frmWrdAutomation opens when the company has meetings.</summary>
+    Public Class BoardMeetingTests
+        Inherits MeetingsHarness
+
+        Private Sub SeedMeetings()
+            Exec("INSERT INTO BoardMeeting (CompanyCode, BoardMeeting_Date, BoardMeeting_Time, BoardMeeting_Place) VALUES ('1', 20240115, 143000, 'Mumbai')")
+            Exec("INSERT INTO BoardMeeting (CompanyCode, BoardMeeting_Place) VALUES ('2', 'Other company')")
+        End Sub
+
+        <Fact>
+        Public Sub BoardMeetingListShowsTheCompanysMeetingsAndDeletes()
+            SeedMeetings()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Assert.True(New W23ACBLL.BoardMeeting_Word_BLL().IsData("CompanyCode=1", BrasatiaException.BrasatiaException.getNewObject(), 1))
+            Dim f As New frm_BoardMeetingList
+            f.Sendoption()
+            Shown(f)
+            Dim list = Field(Of ListView)(f, "lvw_BoardMasterList")
+            Assert.Equal({"Mumbai"}, Texts(list, 3))
+            Assert.Equal({"1"}, Texts(list, 4))
+            list.Items(0).Focused = True
+            Run(f, "DeleteRow", 1)
+            Assert.Empty(list.Items)
+        End Sub
+
+        <Fact>
+        Public Sub ExportListShowsTheCompanysMeetingsAndDeletes()
+            SeedMeetings()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim f As New frm_ExportList
+            f.Sendoption()
+            Shown(f)
+            Dim list = Field(Of ListView)(f, "lvw_BoardMasterList")
+            Assert.Equal({"Mumbai"}, Texts(list, 3))
+            Assert.Equal("14:30", Texts(list, 2)(0))
+            list.Items(0).Focused = True
+            Run(f, "DeleteRecord", 1)
+            Assert.Empty(list.Items)
+        End Sub
+    End Class
+End Namespace
