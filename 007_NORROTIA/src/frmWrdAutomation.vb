@@ -226,10 +226,12 @@ Partial Public Class frmWrdAutomation
                 Dim result As DialogResult
                 result = frm.ShowDialog()
             Else
-                BrasatiaMDIBaseForm.objfrmExtractMinut = New frm_ExtractMinutBM
-                BrasatiaMDIBaseForm.objfrmExtractMinut.MdiParent = Me
-                BrasatiaMDIBaseForm.objfrmExtractMinut.Sendoption()
-                BrasatiaMDIBaseForm.objfrmExtractMinut.Show()
+                ' Kept only once Sendoption has run, so a form that failed to load is not focused later.
+                Dim frmExtract As New frm_ExtractMinutBM
+                frmExtract.MdiParent = Me
+                frmExtract.Sendoption()
+                BrasatiaMDIBaseForm.objfrmExtractMinut = frmExtract
+                frmExtract.Show()
             End If
         Else
             ' A closed extract form is disposed but still referenced. It is treated like the
@@ -245,10 +247,11 @@ Partial Public Class frmWrdAutomation
                     Dim result As DialogResult
                     result = frm.ShowDialog()
                 Else
-                    BrasatiaMDIBaseForm.objfrmExtractMinut = New frm_ExtractMinutBM
-                    BrasatiaMDIBaseForm.objfrmExtractMinut.MdiParent = Me
-                    BrasatiaMDIBaseForm.objfrmExtractMinut.Sendoption()
-                    BrasatiaMDIBaseForm.objfrmExtractMinut.Show()
+                    Dim frmExtract As New frm_ExtractMinutBM
+                    frmExtract.MdiParent = Me
+                    frmExtract.Sendoption()
+                    BrasatiaMDIBaseForm.objfrmExtractMinut = frmExtract
+                    frmExtract.Show()
                 End If
 
             Else

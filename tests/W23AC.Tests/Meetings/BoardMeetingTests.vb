@@ -44,5 +44,16 @@ Namespace Meetings
             Run(f, "DeleteRecord", 1)
             Assert.Empty(list.Items)
         End Sub
+
+        ' The extract opens frm_ExtractMinutBM, whose showTemp stops at the hidden A.k.sj(915104): the
+        ' launcher keeps no form that failed to load, so the next click tries again rather than focus it.
+        <Fact>
+        Public Sub ExtractMinutesKeepsNoFormThatFailedToLoad()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim item = DirectCast(host.GetType().GetProperty("ExtractMinutesToolStripMenuItem", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(host), ToolStripMenuItem)
+            Assert.Throws(Of NullReferenceException)(Sub() item.PerformClick())
+            Assert.Throws(Of NullReferenceException)(Sub() item.PerformClick())
+        End Sub
     End Class
 End Namespace
