@@ -575,6 +575,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -721,6 +722,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -765,6 +767,7 @@ Public Class WordUtility_DALC
                         If (DatabaseSetup.GetInsertQuery(templ_masID, lc_objcmd, "TemplateMas")) Then
                             If (obj_mem_conobj.ExecuteNonQuery(lc_objcmd) > 0) Then
                                 new_ID = DatabaseSetup.GetNewInsertedID(obj_mem_conobj, "TemplateMas")
+                                lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED
                                 For Each lc_TemplateNodeData In alist_TemplateNode
                                     lc_objcmd = New OleDbCommand
                                     ' Every node, including one with a non-zero ID, is
@@ -1114,6 +1117,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -1733,6 +1737,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()
@@ -1933,6 +1938,7 @@ Public Class WordUtility_DALC
             If (lc_webexception.Message = Utility23AC.MSG_ROW_INSERTED) Then
 
                 Dim bool_commit As Boolean = obj_mem_conobj.Commit()
+                bool_ret = bool_commit
 
             Else
                 Dim bool_rollbk As Boolean = obj_mem_conobj.RollBack()

@@ -5151,3 +5151,8 @@ END;
 -- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
 CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
 CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
+-- Meetings
+-- The board meetings frm_BoardMeetingList and frm_ExportList list: date, time and place.
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Date] INT DEFAULT 0;
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
+ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;

@@ -1,0 +1,182 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace Meetings
+    ''' <summary>The masters frmWrdAutomation opens (create, SendOption, show, as its menu does).</summary>
+    Public Class WordMastersTests
+        Inherits MeetingsHarness
+
+        <Fact>
+        Public Sub ResolutionTypeSavesListsRefusesDuplicateUpdatesAndDeletes()
+            Dim f = Shown(New frm_Resolutiontype)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "Board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Equal({"Board"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Run(f, "LoadData")
+            Field(Of TextBox)(f, "txt_NodeName").Text = "Special"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim again = Shown(New frm_Resolutiontype)
+            again.SendOption()
+            list = Field(Of ListView)(again, "lvw_templist")
+            Assert.Equal({"Special"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(again, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
+
+        <Fact>
+        Public Sub VariableMasterSavesListsRefusesDuplicateAndUpdates()
+            Dim f = Shown(New frm_variableMaster)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_name").Text = "Total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Field(Of TextBox)(f, "txt_name").Text = "total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_varlist")
+            Assert.Equal({"Total"}, Texts(list, 0))
+            Assert.Equal({"TextBox"}, Texts(list, 2))
+            list.Items(0).Selected = True
+            Run(f, "CopytextbOxValue")
+            Field(Of TextBox)(f, "txt_name").Text = "Grand Total"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Dim again = Shown(New frm_variableMaster)
+            again.SendOption()
+            Assert.Equal({"Grand Total"}, Texts(Field(Of ListView)(again, "lvw_varlist"), 0))
+        End Sub
+
+        <Fact>
+        Public Sub FormatSettingSavesAndComesBackOnReopen()
+            Dim f = Shown(New frm_VariableFormatSetting)
+            Field(Of ComboBox)(f, "cmb_string").SelectedIndex = 1
+            Field(Of ComboBox)(f, "cmb_Date").SelectedIndex = 0
+            Field(Of ComboBox)(f, "cmb_time").SelectedIndex = 2
+            Dim time = Field(Of ComboBox)(f, "cmb_time").Text
+            Dim day = Field(Of ComboBox)(f, "cmb_Date").Text
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.True(f.IsDisposed)
+            Dim again = Shown(New frm_VariableFormatSetting)
+            Assert.Equal("Lower Case", Field(Of ComboBox)(again, "cmb_string").Text)
+            Assert.Equal(day, Field(Of ComboBox)(again, "cmb_Date").Text)
+            Assert.Equal(time, Field(Of ComboBox)(again, "cmb_time").Text)
+        End Sub
+
+        <Fact>
+        Public Sub DraftingTemplateListAddsRefusesDuplicateRenamesAndDeletes()
+            Dim f = Shown(New frm_TempMaslist)
+            f.SendOption("DBF")
+            Field(Of TextBox)(f, "txt_Name").Text = "Notice"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Field(Of TextBox)(f, "txt_Name").Text = "notice"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Equal({"Notice"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_update").PerformClick()
+            Field(Of TextBox)(f, "txt_Name").Text = "Agenda"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim again = Shown(New frm_TempMaslist)
+            again.SendOption("DBF")
+            list = Field(Of ListView)(again, "lvw_templist")
+            Assert.Equal({"Agenda"}, Texts(list, 1))
+            list.Items(0).Selected = True
+            Field(Of Button)(again, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
+
+        <Fact>
+        Public Sub MinutesListsTemplateTypesSavesRefusesDuplicateUpdatesAndDeletes()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim t = Shown(New frm_TempMaslist)
+            t.SendOption("DBF")
+            Field(Of TextBox)(t, "txt_Name").Text = "Board Minutes"
+            Field(Of Button)(t, "btn_add").PerformClick()
+            Dim f = Shown(New frm_Minutes)
+            f.SendOption()
+            Dim types = Field(Of ComboBox)(f, "cmb_Temptype")
+            Assert.Equal({"Board Minutes"}, types.Items.Cast(Of String)())
+            types.SelectedIndex = 0
+            Field(Of TextBox)(f, "txt_Name").Text = "First meeting"
+            Field(Of TextBox)(f, "txt_Description").Text = "Acme"
+            Field(Of DateTimePicker)(f, "dtp_minutedate").Checked = True
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.Equal("", String.Join("|", m_Messages.Where(Function(m) m.StartsWith("MessageBox"))))
+            f = Shown(New frm_Minutes)
+            f.SendOption()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Contains("First meeting", Texts(list, 0))
+            Field(Of ComboBox)(f, "cmb_Temptype").SelectedIndex = 0
+            Field(Of TextBox)(f, "txt_Name").Text = "first MEETING"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "First meeting").Selected = True
+            Field(Of Button)(f, "btn_editRecord").PerformClick()
+            Assert.Equal("Board Minutes", Field(Of ComboBox)(f, "cmb_Temptype").Text)
+            Field(Of TextBox)(f, "txt_Name").Text = "Second meeting"
+            Field(Of DateTimePicker)(f, "dtp_minutedate").Checked = True
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.Equal({"Board Minutes", "Second meeting"}, Texts(list, 0).OrderBy(Function(s) s))
+            list.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Second meeting").Selected = True
+            Field(Of Button)(f, "btn_Delete").PerformClick()
+            Assert.Equal({"Board Minutes"}, Texts(list, 0))
+        End Sub
+
+        <Fact>
+        Public Sub ResolutionMasterSavesUnderItsTypeRefusesDuplicateUpdatesAndDeletes()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim t = Shown(New frm_Resolutiontype)
+            t.SendOption()
+            Field(Of TextBox)(t, "txt_NodeName").Text = "Board"
+            Field(Of Button)(t, "btn_Save").PerformClick()
+            Dim f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            Dim types = Field(Of ListView)(f, "lvw_restype")
+            Assert.Equal({"Board"}, Texts(types, 0))
+            Field(Of TextBox)(f, "txt_restype").Text = "Bo"
+            types.Items(0).Selected = True
+            Run(f, "SearchListCondition")
+            Field(Of TextBox)(f, "txt_Name").Text = "Appoint auditor"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.True(f.IsDisposed)
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_Name").Text = "appoint AUDITOR"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_ResMaster")
+            Assert.Equal({"Appoint auditor"}, Texts(list, 0))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_Update").PerformClick()
+            Assert.Equal("Board", Field(Of TextBox)(f, "txt_restype").Text)
+            Field(Of TextBox)(f, "txt_Name").Text = "Appoint director"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            list = Field(Of ListView)(f, "lvw_ResMaster")
+            Assert.Equal({"Appoint director"}, Texts(list, 0))
+            Assert.Equal({"Appoint auditor"}, Texts(list, 2))
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_Delete").PerformClick()
+            Assert.Empty(list.Items)
+        End Sub
+
+        ' FrmSpecial, Frm_ordnarey, Deed and Agreement list these folders beside the exe and hand the
+        ' chosen file to Word.
+        <Theory>
+        <InlineData("SPECIALS", "SPECIAL RESOLUTION")>
+        <InlineData("TEMPLATES", "ORDINARY RESOLUTION")>
+        <InlineData("ORF", "DEED")>
+        <InlineData("Files", "AGREEMENT")>
+        Public Sub DraftingFoldersShipADocumentWordOpens(ByVal folder As String, ByVal heading As String)
+            Dim files = IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
+            Assert.Single(files)
+            Dim word As New Microsoft.Office.Interop.Word.Application
+            Assert.StartsWith(heading, word.Documents.Open(CObj(files(0))).Content.Text)
+        End Sub
+    End Class
+End Namespace
