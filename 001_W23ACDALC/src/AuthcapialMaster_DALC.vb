@@ -39,7 +39,7 @@ Partial Public Class AuthcapialMaster_DALC
         Dim ret_Ds As DataSet = Nothing
         Try
             mdic_ParamCondition = New Dictionary(Of String, String)
-            mdic_ParamCondition.Add("Captialmaster", "SELECT * FROM Captialmaster ORDER BY txt_captial_master ASC")
+            mdic_ParamCondition.Add("WEBTB_Issued_Capital_Master", "SELECT * FROM Captialmaster ORDER BY txt_captial_master ASC")
             ret_Ds = GetData(mdic_ParamCondition, webex)
         Catch ex As Exception
             webex.Message = "DBERR"

@@ -50,7 +50,7 @@ Public Class AuthCapital_BLL
     ''' entry.
     ''' </summary>
     Public Sub AddAuthcapialMaster()
-        objAuthcapialMaster.AddAuthcapialMaster = DataAuthcapialMaster
+        objAuthcapialMaster.Parents = DataAuthcapialMaster
         DataAuthcapialMaster = New AuthcapialMaster()
     End Sub
 

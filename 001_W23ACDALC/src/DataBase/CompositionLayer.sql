@@ -5123,3 +5123,8 @@ CREATE TABLE [YearMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [fromdate] DATETIME
 );
+
+-- Registers
+-- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
+-- and the total as totalnominalvalue.
+CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue] FROM [AuthCapitalMaster];

@@ -1,0 +1,70 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace Registers
+    ''' <summary>
+    ''' A temp company database with one saved company (the one worked on), and a timer that
+    ''' closes the modal message boxes the screens raise, remembering their text.
+    ''' </summary>
+    Public MustInherit Class RegisterTestBase
+        Implements IDisposable
+
+        Protected ReadOnly Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 200}
+        Protected ReadOnly UnderTest As New List(Of Form)
+
+        Protected Sub New()
+            Folder = Path.Combine(Path.GetTempPath(), "Registers_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(Folder, "DataBase", "CompositionLayer.mdb")
+            Dim bll As New W23ACBLL.CompanyMaster
+            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.AddCompanyList()
+            bll.Data_Login.LoginName = "admin"
+            bll.AddLogin()
+            bll.AddCompanyMaster()
+            bll.AddRegisterofficeAdd()
+            bll.AddCorporateofficeAdd()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            CLSCompny.c_CompId = 1
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            For Each f As Form In UnderTest
+                If Not f.IsDisposed Then f.Dispose()
+            Next
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer Then f.Close()
+            Next
+        End Sub
+
+        Protected Shared Function Field(Of T As Control)(ByVal form As Control, ByVal name As String) As T
+            Return DirectCast(form.Controls.Find(name, True)(0), T)
+        End Function
+
+        ''' <summary>Rows of a table of the company database, read straight from it.</summary>
+        Protected Function Rows(ByVal sql As String) As DataTable
+            Dim q As New Dictionary(Of String, String) From {{"t", sql}}
+            Return New BaseDALC(1).GetData(q, BrasatiaException.BrasatiaException.getNewObject()).Tables("t")
+        End Function
+
+        Protected Shared Sub Pump()
+            For i As Integer = 1 To 5
+                Application.DoEvents()
+            Next
+        End Sub
+    End Class
+End Namespace

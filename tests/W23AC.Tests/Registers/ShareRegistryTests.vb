@@ -1,0 +1,46 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports WebControl
+Imports Xunit
+
+Namespace Registers
+    ''' <summary>The share registry screens (JOBS.md G), each opened as its M10 launcher opens it.</summary>
+    Public Class ShareRegistryTests
+        Inherits RegisterTestBase
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            Dim parent As New Form With {.IsMdiContainer = True}
+            UnderTest.Add(parent)
+            UnderTest.Add(frm)
+            parent.Show()
+            frm.MdiParent = parent
+            Return frm
+        End Function
+
+        <Fact>
+        Public Sub AuthorisedCapitalSavesAShareClassAndListsIt()
+            Dim frm = Open(New frm_AuthorisedCapital)
+            frm.Sendoption()
+            frm.Show()
+            Pump()
+            Field(Of WebTextBox)(frm, "txt_CategoryofShare").Text = "Equity A"
+            Field(Of WebCombo)(frm, "cmb_Typeofshares").SelectedIndex = 1
+            Field(Of WebCombo)(frm, "cmb_SubTypeEquityShare").SelectedIndex = 1
+            Field(Of DateTimePicker)(frm, "dtp_MeetingDate").Checked = True
+            Field(Of WebTextBox)(frm, "txt_Noofshares").Text = "1000"
+            Field(Of WebTextBox)(frm, "txt_NominalValue").Text = "10"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM AuthCapitalMaster")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal("Equity A", CStr(saved.Rows(0)("shrclassname")))
+            Assert.Equal(1000.0, CDbl(saved.Rows(0)("NoofShare")))
+
+            Dim again = Open(New frm_AuthorisedCapital)
+            again.Sendoption()
+            Dim list = Field(Of ListView)(again, "lst_AuthCap")
+            Assert.Equal(1, list.Items.Count)
+            Assert.Equal("Equity A", list.Items(0).SubItems(3).Text)
+        End Sub
+    End Class
+End Namespace
