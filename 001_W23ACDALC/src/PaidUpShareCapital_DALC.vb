@@ -16,7 +16,7 @@ Partial Public Class PaidUpShareCapital_DALC
         Dim ds As DataSet = Nothing
         Try
             mDictionary = New Dictionary(Of String, String)
-            mDictionary.Add("ShareCapital", PaidUpShareCapital.TABLE_NAME)
+            mDictionary.Add("ShareCapital", "SELECT * FROM " & PaidUpShareCapital.TABLE_NAME)
             ' ds stays Nothing if anything here throws, so the caller receives Nothing, with
             ' FAIL and the exception text set in webex.
             ds = GetData(mDictionary, webex)

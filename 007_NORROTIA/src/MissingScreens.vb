@@ -46,18 +46,6 @@ Public Class AudtComments
     End Sub
 End Class
 
-''' <summary>Paid-up share capital of the company.</summary>
-Public Class frm_PaidUpShareCapital
-    Inherits System.Windows.Forms.Form
-
-    Public Sub New()
-        Me.Text = "Paid Up Share Capital"
-    End Sub
-
-    Public Sub Sendoption()
-    End Sub
-End Class
-
 ''' <summary>Capital structure in the Excel layout; only the form slot in A.FormInstances names it.</summary>
 Public Class frm_CapitalStructureExcel
     Inherits System.Windows.Forms.Form

@@ -1,26 +1,27 @@
 ' Members that the pieces of frm_issuedcaptial use and no piece declares, written from their callers.
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
+' The dispatcher's mode flags (ACTGLOBAL.cashquotedmarketvalue .. FlagClose) are told apart by number.
 Partial Class frm_issuedcaptial
     Friend NotInheritable Class ACTGLOBAL
         Public Const AddFix As String = ""
         Public Const AuthcapitalShares As String = "AuthcapitalShares"
         Public Const C1_flag As String = ""
-        Public Const FlagAddinShrCapital As String = ""
-        Public Const FlagClose As String = ""
-        Public Const FlagEdit As String = ""
-        Public Const Flaglastid As String = ""
+        Public Const FlagAddinShrCapital As Integer = 9
+        Public Const FlagClose As Integer = 10
+        Public Const FlagEdit As Integer = 5
+        Public Const Flaglastid As Integer = 6
         Public Const ShareIssueCapital As String = "ShareIssueCapital"
         Public Const SucessfullyUpdated As String = ""
         Public Const allotamount_atpar As String = ""
-        Public Const cancel As String = ""
-        Public Const cashquotedmarketvalue As String = ""
-        Public Const cashquotedmarketvaluesold As String = ""
-        Public Const cashquotedmarketvaluesold_ As String = ""
-        Public Const cashquotedmarketvaluesold__ As String = ""
+        Public Const cancel As Integer = 8
+        Public Const cashquotedmarketvalue As Integer = 1
+        Public Const cashquotedmarketvaluesold As Integer = 2
+        Public Const cashquotedmarketvaluesold_ As Integer = 3
+        Public Const cashquotedmarketvaluesold__ As Integer = 4
         Public Const inc_dec_auth_cap As String = ""
         Public Const inc_dec_inst As String = ""
-        Public Const lvwSelectedItem As String = ""
+        Public Const lvwSelectedItem As Integer = 7
         Public Const numberoffullyshares As String = ""
         Public Const sharesAllotfixedAtPar As String = ""
         Public Const sharesallotmentid As String = ""
@@ -70,7 +71,7 @@ Partial Class frm_issuedcaptial
     End Sub
     Friend Sub fillshrtypeDetails(ByVal arg1 As Object)
     End Sub
-    Friend FlagClose As Object
+    Friend FlagClose As Object = ACTGLOBAL.FlagClose
     Friend Sub Folio_ApplyMode(ByVal arg1 As Object)
     End Sub
     Friend gActionId As Object
@@ -99,7 +100,9 @@ Partial Class frm_issuedcaptial
     Friend Sub pn_sub_Unit_Populate(ByVal arg1 As Object)
     End Sub
     Friend pxc As Object
+    ' The mode dispatcher: Sendoption hands it the opening mode.
     Friend Sub pxr(ByVal arg1 As Object)
+        lvwshrsdetails_flag(arg1)
     End Sub
     Friend Function ReadIntoDateTimePicker_UsingDateValue(ByVal arg1 As Object) As Object
         Return Nothing

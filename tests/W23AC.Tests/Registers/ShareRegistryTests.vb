@@ -42,5 +42,35 @@ Namespace Registers
             Assert.Equal(1, list.Items.Count)
             Assert.Equal("Equity A", list.Items(0).SubItems(3).Text)
         End Sub
+        Private Sub SaveShareClass(ByVal name As String)
+            Dim bll As New W23ACBLL.AuthCapital_BLL
+            bll.DataAuthcapialMaster.shrclassname = name
+            bll.DataAuthcapialMaster.shrtype = 1
+            bll.DataAuthcapialMaster.NoofShare = 1000
+            bll.AddAuthcapialMaster()
+            bll.AddAuthCapital()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject(), 1))
+        End Sub
+
+        <Fact>
+        Public Sub PaidUpCapitalSavesPerShareClassAndListsIt()
+            SaveShareClass("Equity A")
+            Dim frm = Open(New frm_PaidUpShareCapital)
+            frm.Sendoption()
+            frm.Show()
+            Field(Of ComboBox)(frm, "cmb_ShareClass").SelectedIndex = 0
+            Field(Of TextBox)(frm, "txt_NoofShares").Text = "500"
+            Field(Of TextBox)(frm, "txt_PaidUpVal").Text = "10"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Dim saved = Rows("SELECT * FROM PaidUpShareCapital")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(5000.0, CDbl(saved.Rows(0)("PaidUpTotal")))
+
+            Dim again = Open(New frm_PaidUpShareCapital)
+            again.Sendoption()
+            Dim list = Field(Of ListView)(again, "lst_PaidUp")
+            Assert.Equal("Equity A", list.Items(0).Text)
+            Assert.Equal("500", list.Items(0).SubItems(1).Text)
+        End Sub
     End Class
 End Namespace
