@@ -374,7 +374,7 @@ Partial Public Class ShareAppMaster_DALC : Inherits W23ACDALC.BaseDALC
             Dim opds As DataSet
             opds = GetData(hshTableFields, webex)
             If Not opds.Tables("ShareSchemeApp_Master") Is Nothing Then
-                If opds.Tables("ShareSchemeApp_Master").Rows.Count > 0 Then
+                If opds.Tables("ShareSchemeApp_Master").Rows(0)("appNo") > 0 Then
                     dv = True
                 End If
             End If
@@ -426,7 +426,7 @@ Partial Public Class ShareBoardMeeting_DALC : Inherits W23ACDALC.BaseDALC
             hshTableFields.Add("BoardMeetingFolio", "select Count(*) cnt from BoardMeetingFolio")
             Dim ds As DataSet = GetData(hshTableFields, webex)
             If Not ds.Tables("BoardMeetingFolio") Is Nothing Then
-                If ds.Tables("BoardMeetingFolio").Rows.Count > 0 Then
+                If ds.Tables("BoardMeetingFolio").Rows(0)("cnt") > 0 Then
 
                     retval = True
                 End If

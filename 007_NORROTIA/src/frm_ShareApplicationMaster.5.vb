@@ -158,10 +158,10 @@ Partial Public Class frm_ShareApplicationMaster
         ' through mBrasatiaException1.
         mApplicantMasterBLL.AddApplicantMaster()
 
-        mApplicantMasterBLL.DataAddressNew.FlagMiscRowSerial = m_NewFolio
+        mApplicantMasterBLL.DataAddressNew.FlagN1 = m_NewFolio
         mApplicantMasterBLL.DataAddressNew.ID = m_ApplicantMasID
-        mApplicantMasterBLL.DataAddressNew.Address1 = Me.txtAppadd1.Text.Trim
-        mApplicantMasterBLL.DataAddressNew.Address2 = Me.txtAppadd2.Text.Trim
+        mApplicantMasterBLL.DataAddressNew.Line1 = Me.txtAppadd1.Text.Trim
+        mApplicantMasterBLL.DataAddressNew.Line2 = Me.txtAppadd2.Text.Trim
         ' The test is > 0, not >= 0, so choosing the first country entry, like choosing none,
         ' leaves country, state and district unset.
         If Me.cmlcountry.SelectedIndex > 0 Then
@@ -172,22 +172,22 @@ Partial Public Class frm_ShareApplicationMaster
             If NullToValue(Me.cmlcountry.ItemData(Me.cmlcountry.SelectedIndex), "") = 1 Then
                 ' Reads cmlstate at its SelectedIndex without a guard, so a state must be chosen
                 ' whenever country data is 1.
-                mApplicantMasterBLL.DataAddressNew.StateCode = NullToValue(Me.cmlstate.ItemData(Me.cmlstate.SelectedIndex), "")
-                mApplicantMasterBLL.DataAddressNew.Country = NullToValue(Me.cmlcountry.ItemData(Me.cmlcountry.SelectedIndex), "")
+                mApplicantMasterBLL.DataAddressNew.StateId = NullToValue(Me.cmlstate.ItemData(Me.cmlstate.SelectedIndex), "")
+                mApplicantMasterBLL.DataAddressNew.CountryID = NullToValue(Me.cmlcountry.ItemData(Me.cmlcountry.SelectedIndex), "")
                 mApplicantMasterBLL.DataAddressNew.District = Me.cml_District.Text.Trim
             Else
-                mApplicantMasterBLL.DataAddressNew.StateCode = 0
-                mApplicantMasterBLL.DataAddressNew.ForeignStateName = Me.cmlstate.Text.Trim
+                mApplicantMasterBLL.DataAddressNew.StateId = 0
+                mApplicantMasterBLL.DataAddressNew.StateDetail = Me.cmlstate.Text.Trim
                 mApplicantMasterBLL.DataAddressNew.District = Me.cml_District.Text.Trim
-                mApplicantMasterBLL.DataAddressNew.Country = NullToValue(Me.cmlcountry.ItemData(Me.cmlcountry.SelectedIndex), "")
+                mApplicantMasterBLL.DataAddressNew.CountryID = NullToValue(Me.cmlcountry.ItemData(Me.cmlcountry.SelectedIndex), "")
             End If
 
 
         End If
 
-        mApplicantMasterBLL.DataAddressNew.Area = Me.txtArea.Text.Trim
+        mApplicantMasterBLL.DataAddressNew.City = Me.txtArea.Text.Trim
         mApplicantMasterBLL.DataAddressNew.Pin = Me.txtpin.Text.Trim
-        mApplicantMasterBLL.DataAddressNew.TelNo = Me.txtTeletxt.Text.Trim
+        mApplicantMasterBLL.DataAddressNew.Phone = Me.txtTeletxt.Text.Trim
 
         mApplicantMasterBLL.AddAddressNew()
         mApplicantMasterBLL.AddApplicantMas()

@@ -40,7 +40,16 @@ Partial Class frm_ShareApplicationMaster
     Friend vObjIssuedCapitalMaster_BLL As W23ACBLL.IssuedCapitalMaster_BLL
     Friend Sub cmd_search(ParamArray args() As Object)
     End Sub
+    ' The share classes of the authorised capital, their Id as item data.
     Friend Sub Fill_cbo_CAtegoryForShare(ParamArray args() As Object)
+        cmlcategoryofshare.Items.Clear()
+        cmlcategoryofshare.ItemData.Clear()
+        Dim ds As DataSet = New W23ACBLL.AuthCapital_BLL().GetDataList(A1222, BrasatiaException.BrasatiaException.getNewObject())
+        If ds Is Nothing OrElse ds.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then Return
+        For Each r As DataRow In ds.Tables("WEBTB_Issued_Capital_Master").Rows
+            cmlcategoryofshare.Items.Add(r("shrclassname").ToString)
+            cmlcategoryofshare.ItemData.Add(r("Id").ToString)
+        Next
     End Sub
     Friend vObjXmlStructureMap_BLL As W23ACBLL.XmlStructureMas_BLL
     Friend tbl_ApplicantMas As Object
@@ -49,7 +58,12 @@ Partial Class frm_ShareApplicationMaster
     End Function
     Friend CNT_TBL_FATCA As Object
     Friend CNT_TBL_ATTRIBUTENO_01_COUNTRY_CODE_MASTER As Object
-    Friend A1222 As Object
+    ' The company worked on.
+    Friend ReadOnly Property A1222 As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Friend MsgCaption As Object
     Friend Sub bindApplicantMas(ParamArray args() As Object)
     End Sub

@@ -3,7 +3,12 @@
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class frm_ShareApplicationMaster_NewOrUpdate
-    Friend WithEvents FmShareApplicationMDI As New Form
+    ' The editor opens as a child of the main window.
+    Friend ReadOnly Property FmShareApplicationMDI As Form
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
     ' The message caption: the program's name.
     Private ReadOnly Property ProjectSetting As String
         Get

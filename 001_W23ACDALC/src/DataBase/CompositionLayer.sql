@@ -3495,10 +3495,6 @@ CREATE TABLE [ShareLedgerFolio] (
   [ShareAuthCapitalId] INT DEFAULT 0
 );
 
-CREATE TABLE [ShareSchemeApp_Master] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [SigningDate] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [DirectorMasterID] INT DEFAULT 0,
@@ -5128,3 +5124,5 @@ CREATE TABLE [YearMaster] (
 -- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
 -- and the total as totalnominalvalue.
 CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue] FROM [AuthCapitalMaster];
+-- The share application list and its count read the saved applications as ShareSchemeApp_Master.
+CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];

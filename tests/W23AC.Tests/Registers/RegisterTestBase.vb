@@ -55,6 +55,14 @@ Namespace Registers
             Return DirectCast(form.Controls.Find(name, True)(0), T)
         End Function
 
+        ''' <summary>A control by its field name, for designers that give their controls no Name.</summary>
+        Protected Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
+            Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+            Dim p = form.GetType().GetProperty(name, flags)
+            If p IsNot Nothing Then Return DirectCast(p.GetValue(form), T)
+            Return DirectCast(form.GetType().GetField(name, flags).GetValue(form), T)
+        End Function
+
         ''' <summary>Rows of a table of the company database, read straight from it.</summary>
         Protected Function Rows(ByVal sql As String) As DataTable
             Dim q As New Dictionary(Of String, String) From {{"t", sql}}

@@ -72,5 +72,25 @@ Namespace Registers
             Assert.Equal("Equity A", list.Items(0).Text)
             Assert.Equal("500", list.Items(0).SubItems(1).Text)
         End Sub
+        <Fact>
+        Public Sub ShareApplicationSavesFromTheNewEntryScreenAndTheLauncherThenOffersUpdate()
+            SaveShareClass("Equity A")
+            Dim bll As New W23ACBLL.ShareAppMas_BLL
+            Assert.False(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareApplicationMaster)
+            frm.Sendoption("", 0)
+            frm.Show()
+            Pump()
+            Member(Of WebTextBox)(frm, "txtApplicantName").Text = "R Sharma"
+            Member(Of WebTextBox)(frm, "txtApplicationNo").Text = "A-1"
+            Member(Of WebCombo)(frm, "cmlcategoryofshare").SelectedIndex = 0
+            Member(Of WebTextBox)(frm, "txtSharesApplied").Text = "100"
+            Member(Of Button)(frm, "ButtonCustom1").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM ShareSchemeApp_Master")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
+            Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
     End Class
 End Namespace
