@@ -69,7 +69,7 @@ Partial Class frm_ShareAllotment
     Private Function getSharAllotPrice(ByVal p1 As Object) As Object
         Return Nothing
     End Function
-    Private modGeneral As Object
+    Private ReadOnly modGeneral As New FormStyle
     Private nColIndex_ShareAllotment_AmountPaid As Object
     Private nColIndex_ShareAllotment_CapitalAllotment As Object
     Private nColIndex_ShareAllotment_CapitalAllotmentPrice As Object

@@ -5,7 +5,7 @@ Partial Class frm_SharePaymentDetail
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, _grdShareAllocation.ColumnStateChanged, _grdShareAllocation.EditingControlShowing, _grdShareAllocation.DataError, _grdShareAllocation.CellEnter
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
