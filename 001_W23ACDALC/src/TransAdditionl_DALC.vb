@@ -31,7 +31,7 @@ Public Class TransAdditionl_DALC
         ' 7, then the separators and 23ACSys_Data.mdb, so each company has its own data file.
         intCompid = compId
         ' extract connection string
-        strConnString = DatabaseSetup.DBComp & compId & "\" & "\23ACSys_Data.mdb"
+        strConnString = DatabaseSetup.DBComp & compId.ToString & ".que"
     End Sub
     ''' <summary>
     ''' Returns the tblPGroupMaster rows with the fixed group code under the name groupId; if Open

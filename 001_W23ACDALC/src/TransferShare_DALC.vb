@@ -29,7 +29,7 @@ Public Class TransferShare_DALC
         MyBase.New(compId)
         intCompid = compId
         ' extract connection string
-        strConnString = DatabaseSetup.DBComp & compId & "\" & "\23ACSys_Data.mdb"
+        strConnString = DatabaseSetup.DBComp & compId.ToString & ".que"
     End Sub
 
     ''' <summary>

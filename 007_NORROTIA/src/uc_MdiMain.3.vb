@@ -704,9 +704,9 @@ Partial Public Class uc_MdiMain
 
 
         objshare = New Transfershare_BLL
-        dsshare = objshare.Getformdata(CLSCompny.c_CoRegNo)
+        dsshare = objshare.Getformdata(CLSCompny.c_CompId)
         objshare = Nothing
-        If dsshare.Tables("TBL_FB_Transferdetail").Rows.Count > 0 Then
+        If dsshare.Tables("Applicantmasterid").Rows.Count > 0 Then
             ' The transfer list is shown modally with ShowDialog and has no MdiParent, so the menu
             ' waits until it closes.
             formCollection.frmListtransferdetail = New ListTransferdetail
