@@ -67,22 +67,22 @@ Partial Public Class DatabaseSetup
                     ' The last field closes both parenthesised lists, and it is checked before the
                     ' id test.
                     If (objEntity.IsLastItem = True) Then
-                        SqlQueryFields.Append("," & objEntity.GetObjName & " )")
+                        SqlQueryFields.Append("," & objEntity.GetFieldName & " )")
                         SqlQueryValues.Append(",? )")
                     Else
                         ' The id column is never written by an insert, and Continue Do also skips
                         ' adding its parameter.
-                        If objEntity.GetObjName.ToString.ToLower = "id" Then
+                        If objEntity.GetFieldName.ToString.ToLower = "id" Then
                             Continue Do
                         Else
                             If nCount = 0 Then
                                 '// Instead of appending Query directly append into Builder
-                                SqlQueryFields.Append(objEntity.GetObjName)
+                                SqlQueryFields.Append(objEntity.GetFieldName)
                                 SqlQueryValues.Append("?")
                                 nCount += 1
                             Else
                                 '// Instead of appending Query directly append into Builder
-                                SqlQueryFields.Append("," & objEntity.GetObjName)
+                                SqlQueryFields.Append("," & objEntity.GetFieldName)
                                 SqlQueryValues.Append(",?")
                             End If
                         End If
@@ -100,7 +100,7 @@ Partial Public Class DatabaseSetup
                     End If
                     ' The parameter is added in the same pass that appends the field name, so its
                     ' position matches that name's place in the values list.
-                    Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetObjName, schema, objEntity.CurrObjOleDataType))
+                    Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetFieldName, schema, objEntity.CurrObjOleDataType))
                 End If
 
             Loop While objEntity.MoveNext
@@ -149,17 +149,17 @@ Partial Public Class DatabaseSetup
                 If objEntity.CurrObjOleDataType = OleDb.OleDbType.Date And objEntity.CurrObjVal Is Nothing Then
                     Continue Do
                 Else
-                    If objEntity.GetObjName.ToString.ToLower = "id" Then
+                    If objEntity.GetFieldName.ToString.ToLower = "id" Then
                         ' The id value is kept for the WHERE clause; Continue Do skips both the
                         ' SET entry and the parameter for it.
                         num = objEntity.CurrObjVal
                         Continue Do
                     Else
                         If nCount = 0 Then
-                            SqlQuery.Append(objEntity.GetObjName & "=?")
+                            SqlQuery.Append(objEntity.GetFieldName & "=?")
                             nCount += 1
                         Else
-                            SqlQuery.Append("," & objEntity.GetObjName & "=?")
+                            SqlQuery.Append("," & objEntity.GetFieldName & "=?")
                         End If
                     End If
                 End If
@@ -174,7 +174,7 @@ Partial Public Class DatabaseSetup
                 Else
                     schema = objEntity.CurrObjVal
                 End If
-                Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetObjName, schema, objEntity.CurrObjOleDataType))
+                Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetFieldName, schema, objEntity.CurrObjOleDataType))
             Loop While objEntity.MoveNext
             SqlQuery.Append(" WHERE id=?")
             ' Added after all SET parameters so its position lines up with the single "?" at the

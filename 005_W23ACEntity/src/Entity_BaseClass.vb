@@ -101,6 +101,12 @@
         Return Nothing
     End Function
 
+    ''' <summary>The column of the current position: a form fragment (&lt;li field='X'&gt;...) names it in its field attribute.</summary>
+    Public Function GetFieldName() As String
+        Dim m = System.Text.RegularExpressions.Regex.Match(CStr(GetObjName()), "field='([^']*)'")
+        Return If(m.Success, m.Groups(1).Value, CStr(GetObjName()))
+    End Function
+
     ''' <summary>
     ''' The name handed to the constructor when it is text, else "".
     ''' </summary>

@@ -9,7 +9,8 @@ Partial Class FormCHG7
         End Class
     End Class
     Friend NotInheritable Class Util23AC
-        Public Shared formatshortdate As Object
+        ' The short date pattern, which CDate reads back.
+        Public Shared formatshortdate As String = "d"
         Public Shared DataLines_count As Object
         Public Shared m_guid As Object
         Public Shared SheetExcelChgName As Object
@@ -17,14 +18,42 @@ Partial Class FormCHG7
     End Class
     Friend NotInheritable Class BusinessEntities
         Public NotInheritable Class Classes
-            Public Shared Formularfj As Object
+            ' The CHG_7 columns each grid cell is listed from (the cells insert() saves them from).
+            Public NotInheritable Class Formularfj
+                Public Const ColumnId As String = "Id"
+                Public Const ColumnS_No As String = "S_No"
+                Public Const ColumnDate_Creation As String = "Date_Creation"
+                Public Const Columndate_Ragistrion As String = "Date_Ragistrion"
+                Public Const Columnshort_dec_proCHARGE As String = "Short_Dec_pro_Chrg"
+                Public Const Columnperiod As String = "Period"
+                Public Const ColumnAmont As String = "Amount"
+                Public Const Columnname As String = "Name"
+                Public Const Columnaddress As String = "Address"
+                Public Const ColumnTerm_Condition As String = "Term_Condition"
+                Public Const Columndeciprition As String = "Deciprition"
+                Public Const Columndate_modification As String = "Date_Modification"
+                Public Const Columndate_modification_reg As String = "Date_Modification_reg"
+                Public Const Columnprecision_mainlevee As String = "Desciprition_Modify"
+                Public Const Column_restiction_mainlevee As String = "Particular_Modify"
+                Public Const Columndate_satisfication As String = "Date_Satisfication"
+                Public Const Columndate_satisfication_reg As String = "Date_reg_Satisfication"
+                Public Const Columndelay_date As String = "Delay_Date"
+                Public Const Columndelay_Fact As String = "Delay_Fact"
+                Public Const Columnreasion_delay As String = "Reasion_Delay"
+            End Class
         End Class
     End Class
     Friend NotInheritable Class DataCl
         Public Shared G_title As Object
-        Public Shared User_guid As Object
-        Public Shared DataTable As Object
-        Public Shared column_Nom_DataCl As Object
+        ' The company worked on: the register is saved and read in its database.
+        Public Shared ReadOnly Property User_guid As Integer
+            Get
+                Return gCompanyID
+            End Get
+        End Property
+        ' The table GetData_CHG7 fills, listed in serial order.
+        Public Shared DataTable As String = W23ACDALC.DatabaseSetup.TableRuletoCHGNew
+        Public Shared column_Nom_DataCl As String = "S_No"
         Public Shared DBValuesIntialized As Object
     End Class
     Friend Function NVLString(ParamArray args() As Object) As Object

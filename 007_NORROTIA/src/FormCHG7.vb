@@ -117,6 +117,7 @@ Public Class FormCHG7
     Private Sub insert()
         ' Runs through RowCount - 1, so the grid's last row is also passed to AddFrom_CHG7.
         For Row As Integer = 0 To Me.grd__reg_FormCHG4.RowCount - 1
+            If Me.grd__reg_FormCHG4.Rows(Row).IsNewRow Then Continue For
             ' A blank Id becomes 0; DeleteRowToolStripMenuItem_Click treats a row whose Id is not
             ' above DataCl.DBValuesIntialized as unsaved.
             _CHG_7_BLL.Data_CHG_7.Id = CLng(NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(0).Value, 0))

@@ -31,6 +31,8 @@ Partial Public Class FormSH_3Excel
                 If type = "J" OrElse type = "E" Then Return 0
                 Return ""
             End If
+            ' A calendar cell holds a Date; a text kind reads it as text.
+            If TypeOf value Is Date AndAlso type <> "J" AndAlso type <> "E" Then Return CStr(value)
             Return value
         End Function
         Friend Shared Function IsValidDate(ByVal value As String) As Boolean

@@ -23,6 +23,8 @@ Partial Class RegisterMBP_3
         ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
         Public Shared Function CheckNull(ParamArray args() As Object) As Object
             If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return If(args.Length > 1, args(1), "")
+            ' A calendar cell holds a Date; with a text default the caller reads it as text.
+            If TypeOf args(0) Is Date AndAlso (args.Length < 2 OrElse TypeOf args(1) Is String) Then Return CStr(args(0))
             Return args(0)
         End Function
         ''' <summary>Null or DBNull as empty text.</summary>

@@ -77,6 +77,8 @@ Public Module NullHelpers
     ''' <summary>Nothing and DBNull give the default ("" when none is given); anything else is returned.</summary>
     Public Function NVL(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If IsMissing(value) Then Return defaultValue
+        ' A calendar cell holds a Date; with a text default the caller reads it as text.
+        If TypeOf value Is Date AndAlso TypeOf defaultValue Is String Then Return CStr(value)
         Return value
     End Function
 

@@ -33,6 +33,8 @@ Namespace WebControlCS
         ''' <summary>The value, or the default when it is Nothing, DBNull or empty text.</summary>
         Public Shared Function NullToValue(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
             If IsNull(value) OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0) Then Return defaultValue
+            ' A calendar cell holds a Date; with a text default the caller reads it as text.
+            If TypeOf value Is Date AndAlso TypeOf defaultValue Is String Then Return CStr(value)
             Return value
         End Function
 

@@ -47,9 +47,18 @@ Namespace Registers
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer Then f.Close()
+                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer Then
+                    Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
+                    f.Close()
+                End If
             Next
         End Sub
+
+        Protected ReadOnly Messages As New List(Of String)
+
+        Private Shared Function AllTexts(ByVal c As Control) As IEnumerable(Of String)
+            Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x.Text}.Concat(AllTexts(x)))
+        End Function
 
         Protected Shared Function Field(Of T As Control)(ByVal form As Control, ByVal name As String) As T
             Return DirectCast(form.Controls.Find(name, True)(0), T)

@@ -1,0 +1,37 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace Registers
+    ''' <summary>The statutory registers (JOBS.md H), each screen opened as its M8 launcher opens it.</summary>
+    Public Class StatutoryRegisterTests
+        Inherits RegisterTestBase
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            UnderTest.Add(frm)
+            Return frm
+        End Function
+
+        <Fact>
+        Public Sub ChargeRegisterSavesARowWhoseDatesComeFromCalendarCells()
+            Dim frm = Open(New FormCHG7)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = 1
+            row.Cells(2).Value = "CH-1"
+            row.Cells(3).Value = New Date(2026, 4, 1)
+            row.Cells(4).Value = New Date(2026, 4, 10)
+            row.Cells(7).Value = "500000"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM CHG_7")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260401L, CLng(saved.Rows(0)("Date_Creation")))
+            ' Saved rows are listed again (the grid's own new row follows them).
+            Assert.Equal("500000", CStr(grid.Rows(0).Cells(7).Value))
+        End Sub
+    End Class
+End Namespace
