@@ -43,6 +43,7 @@ Partial Public Class DatabaseSetup
     ''' when the command was built, False on failure with details left on the shared error object.
     ''' </summary>
     Public Shared Function GetInsertQuery(ByVal objEntity As Entity_BaseClass, ByRef cmd As OleDbCommand, ByVal TableName As String) As Boolean
+        If String.IsNullOrEmpty(TableName) Then TableName = objEntity.GetTableName() ' no name given: the entity's own table
         Dim Err As Boolean = False
         Dim SqlQueryValues, SqlQueryFields As New System.Text.StringBuilder
         Dim schema As Object
@@ -136,6 +137,7 @@ Partial Public Class DatabaseSetup
     ''' placeholder.
     ''' </summary>
     Public Shared Function GetUpdateQuery(ByVal objEntity As Entity_BaseClass, ByRef cmd As OleDbCommand, ByVal TableName As String) As Boolean
+        If String.IsNullOrEmpty(TableName) Then TableName = objEntity.GetTableName() ' no name given: the entity's own table
         Dim Err As Boolean = False
         Dim SqlQuery As New System.Text.StringBuilder
         Dim num As Integer

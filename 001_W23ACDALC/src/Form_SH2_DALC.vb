@@ -156,7 +156,7 @@ Public Class Form_SH2_DALC
                 ' The complete SELECT is passed as the where entry and InvoiceDate as the order
                 ' column for GetDataSet to assemble.
                 listWhere.Add(sql)
-                listOrderBy.Add("InvoiceDate")
+                listOrderBy.Add("Table")
 
                 cmd.CommandType = CommandType.Text
                 ds = connection.GetDataSet(cmd, listWhere, listOrderBy)

@@ -87,7 +87,7 @@ Public Class Register_SH_2
             ai_grd_invf = 2099999999
             ai_grd_invt = 2000000001
         End If
-        ld_data = bll_form_SH_2.GetData_Form_SH2(ai_grd_invt, ai_grd_invf, dy.usr_id)
+        ld_data = bll_form_SH_2.GetData_Form_SH2(ai_grd_invt, ai_grd_invf, gCompanyID)
         ' Releases the business object, so a caller such as InsertData that still needs one must
         ' not rely on it after this call.
         bll_form_SH_2 = Nothing
@@ -161,7 +161,7 @@ Public Class Register_SH_2
         ex = BrasatiaException.BrasatiaException.getNewObject
         bll_form_SH_2 = New Form_SH2_BLL
         Call GetGridData()
-        Dim int_recIns As Integer = bll_form_SH_2.Insert(dy.usr_id, ex)
+        Dim int_recIns As Integer = bll_form_SH_2.Insert(gCompanyID, ex)
 
         If int_recIns > 0 Then
             int_record_insert = int_recIns

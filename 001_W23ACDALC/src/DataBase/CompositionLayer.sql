@@ -3261,11 +3261,6 @@ CREATE TABLE [SH_10] (
   [Month] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [SH_2] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DocumentNo] INT DEFAULT 0
-);
-
 CREATE TABLE [SH_3] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
@@ -5124,3 +5119,6 @@ CREATE TABLE [YearMaster] (
 CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue] FROM [AuthCapitalMaster];
 -- The share application list and its count read the saved applications as ShareSchemeApp_Master.
 CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
+-- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
+-- names and the issue date as the period's InvoiceDate.
+CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];

@@ -33,5 +33,25 @@ Namespace Registers
             ' Saved rows are listed again (the grid's own new row follows them).
             Assert.Equal("500000", CStr(grid.Rows(0).Cells(7).Value))
         End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterSavesAndListsItsRows()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = 1
+            row.Cells(2).Value = "F-7"
+            row.Cells(3).Value = "R Sharma"
+            row.Cells(4).Value = New Date(2026, 5, 2)
+            row.Cells(8).Value = 100
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM Form_SH2")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260502, CInt(saved.Rows(0)("Date_of_Issue")))
+            Assert.Equal("F-7", CStr(grid.Rows(0).Cells(2).Value))
+        End Sub
     End Class
 End Namespace
