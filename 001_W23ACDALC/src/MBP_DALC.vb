@@ -473,7 +473,7 @@ Public Class MBP_DALC
                     strReg_Mbp = strReg_Mbp & " where " & RegMBP.COMPANY_ID_REGMBP & " between " & DateFrom & " and " & DateTO
                 End If
                 alist_cmds.Add(strReg_Mbp)
-                alist_tabs.Add(RegMBP.TABLE_NAME_REGMBP)
+                alist_tabs.Add("data")
                 cmd.CommandType = CommandType.Text
                 ds = ConC.GetDataSet(cmd, alist_cmds, alist_tabs)
 

@@ -129,8 +129,8 @@ Public Class Form_MBP
 
                     ' Each Add raises RowsAdded, which renumbers the No. column of every row.
                     Dim rw As Integer = grd__reg_FormCHG4.Rows.Add()
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(0).Value = getValue_checkNULL(row.Item("reg_no"), "Integer")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(2).Value = getValue_checkNULL(row.Item("Flag"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(0).Value = getValue_checkNULL(row.Item("Id"), "Integer")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(2).Value = getValue_checkNULL(row.Item("Nature_Tras"), "String")
                     ' A stored date greater than zero is shown as dd/MM/yyyy text; zero or less
                     ' leaves the cell empty. For example, a value that NumberToDate turns into 5
                     ' March 2021 shows as "05/03/2021".
@@ -147,49 +147,49 @@ Public Class Form_MBP
                     ' SetDefaultValue_AddPrtis.
                     grd__reg_FormCHG4.Rows.Item(n).Cells(5).Tag = getValue_checkNULL(row.Item("Person_Add"), "String")
                     grd__reg_FormCHG4.Rows.Item(n).Cells(6).Value = getValue_checkNULL(row.Item("Amount"), "Numeric")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(7).Value = getValue_checkNULL(row.Item("Korh"), "String")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(8).Tag = getValue_checkNULL(row.Item("Nature"), "String")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(9).Value = getValue_checkNULL(row.Item("deathdate"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(7).Value = getValue_checkNULL(row.Item("Period"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(8).Tag = getValue_checkNULL(row.Item("Porpose_Loan"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(9).Value = getValue_checkNULL(row.Item("Premium_Loan"), "Numeric")
 
 
-                    If getValue_checkNULL(row.Item("Buy_Date"), "Numeric") > 0 Then
-                        d1 = CDec(getValue_checkNULL(row.Item("Buy_Date"), "Numeric"))
+                    If getValue_checkNULL(row.Item("date_Passing"), "Numeric") > 0 Then
+                        d1 = CDec(getValue_checkNULL(row.Item("date_Passing"), "Numeric"))
                         grd__reg_FormCHG4.Rows.Item(n).Cells(10).Value = WebControlCS.UtilHelper.NumberToDate(d1).Date.ToString("dd/MM/yyyy")
                     Else
                         grd__reg_FormCHG4.Rows.Item(n).Cells(10).Value = ""
                     End If
 
-                    If getValue_checkNULL(row.Item("date_Price_mont"), "Numeric") > 0 Then
-                        d2 = CDec(getValue_checkNULL(row.Item("date_Price_mont"), "Numeric"))
+                    If getValue_checkNULL(row.Item("Date_Selling"), "Numeric") > 0 Then
+                        d2 = CDec(getValue_checkNULL(row.Item("Date_Selling"), "Numeric"))
                         grd__reg_FormCHG4.Rows.Item(n).Cells(11).Value = WebControlCS.UtilHelper.NumberToDate(d2).Date.ToString("dd/MM/yyyy")
                     Else
                         grd__reg_FormCHG4.Rows.Item(n).Cells(11).Value = ""
                     End If
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(12).Value = getValue_checkNULL(row.Item("Price_mont"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(12).Value = getValue_checkNULL(row.Item("Rate"), "Numeric")
 
-                    If getValue_checkNULL(row.Item("Date_Sell"), "Numeric") > 0 Then
-                        d3 = CDec(getValue_checkNULL(row.Item("Date_Sell"), "Numeric"))
+                    If getValue_checkNULL(row.Item("FlagN1"), "Numeric") > 0 Then
+                        d3 = CDec(getValue_checkNULL(row.Item("FlagN1"), "Numeric"))
                         grd__reg_FormCHG4.Rows.Item(n).Cells(13).Value = WebControlCS.UtilHelper.NumberToDate(d3).Date.ToString("dd/MM/yyyy")
                     Else
                         grd__reg_FormCHG4.Rows.Item(n).Cells(13).Value = ""
                     End If
 
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(14).Value = getValue_checkNULL(row.Item("Kind_of_Shares"), "String")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(15).Value = getValue_checkNULL(row.Item("sold"), "Numeric")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(16).Value = getValue_checkNULL(row.Item("remain"), "Numeric")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(17).Value = getValue_checkNULL(row.Item("price"), "Numeric")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(18).Value = getValue_checkNULL(row.Item("Flag1"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(14).Value = getValue_checkNULL(row.Item("FlagC1"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(15).Value = getValue_checkNULL(row.Item("Number_Sec"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(16).Value = getValue_checkNULL(row.Item("Nominal_Value"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(17).Value = getValue_checkNULL(row.Item("Paid"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(18).Value = getValue_checkNULL(row.Item("cost"), "Numeric")
 
-                    If getValue_checkNULL(row.Item("Date_Cont"), "Numeric") > 0 Then
-                        d4 = CDec(getValue_checkNULL(row.Item("Date_Cont"), "Numeric"))
+                    If getValue_checkNULL(row.Item("FlagN2"), "Numeric") > 0 Then
+                        d4 = CDec(getValue_checkNULL(row.Item("FlagN2"), "Numeric"))
                         grd__reg_FormCHG4.Rows.Item(n).Cells(19).Value = WebControlCS.UtilHelper.NumberToDate(d4).Date.ToString("dd/MM/yyyy")
                     Else
                         grd__reg_FormCHG4.Rows.Item(n).Cells(19).Value = ""
                     End If
 
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(20).Value = getValue_checkNULL(row.Item("price_Sell"), "Numeric")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(21).Tag = getValue_checkNULL(row.Item("Paid_From"), "String")
-                    grd__reg_FormCHG4.Rows.Item(n).Cells(22).Value = getValue_checkNULL(row.Item("Paid_from_No"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(20).Value = getValue_checkNULL(row.Item("Selling_price"), "Numeric")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(21).Tag = getValue_checkNULL(row.Item("Remark"), "String")
+                    grd__reg_FormCHG4.Rows.Item(n).Cells(22).Value = getValue_checkNULL(row.Item("Sing"), "String")
                     n += 1
                 Next
                 ' Writes Rows.Count into the last row's No. cell. This is the same number
@@ -849,6 +849,7 @@ Public Class Form_MBP
 
         Dim i As Integer = 0
         For i = 0 To grd__reg_FormCHG4.Rows.Count - 1
+            If grd__reg_FormCHG4.Rows(i).IsNewRow Then Continue For
             ' An id of 0 from a new row sits beside the stored ids of loaded rows in the same
             ' batch.
             B_MBP.Data_From_MBP.Id = CLng(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(0).Value, "Integer"))

@@ -53,5 +53,23 @@ Namespace Registers
             Assert.Equal(20260502, CInt(saved.Rows(0)("Date_of_Issue")))
             Assert.Equal("F-7", CStr(grid.Rows(0).Cells(2).Value))
         End Sub
+        <Fact>
+        Public Sub LoansRegisterSavesItsRowsButNotTheGridsEmptyNewRow()
+            Dim frm = Open(New Form_MBP)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Field(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "Loan"
+            row.Cells(3).Value = New Date(2026, 6, 1)
+            row.Cells(4).Value = "XYZ Ltd"
+            row.Cells(6).Value = "250000"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM " & New W23ACEntity.RegMBP().GetTableName())
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
+        End Sub
     End Class
 End Namespace
