@@ -120,7 +120,7 @@ Public Class Form_SH2_DALC
                 ' Reached with Success only if every processed record affected a row, because any
                 ' failure leaves the loop with Failed.
                 connection.Commit()
-                Insert = True
+                Insert = 1 ' success is a count above 0 (True would read as -1)
             Else
                 connection.RollBack()
                 Insert = False

@@ -97,7 +97,7 @@ Public Class FrmSHExealReport
             int_dt_from = 00000000
         End If
         ' Rows are filtered by the current W2Bxe.XBRLCom.UnitID as well as by the date range.
-        dataSH1 = FormSH2.GetData_Form_SH2(int_dt_from, int_dt_to, W23ACBLL.W2Bxe.XBRLCom.UnitID)
+        dataSH1 = FormSH2.GetData_Form_SH2(int_dt_from, int_dt_to, gCompanyID)
         FormSH2 = Nothing
     End Sub
 #End Region

@@ -84,8 +84,8 @@ Public Class Register_SH_2
             ai_grd_invf = Convert.ToInt32(UtilHelper.DateToNumber(dtp_Dated.Value))
             ai_grd_invt = Convert.ToInt32(UtilHelper.DateToNumber(dtp_from.Value))
         Else
-            ai_grd_invf = 2099999999
-            ai_grd_invt = 2000000001
+            ai_grd_invf = 99999999
+            ai_grd_invt = 0
         End If
         ld_data = bll_form_SH_2.GetData_Form_SH2(ai_grd_invt, ai_grd_invf, gCompanyID)
         ' Releases the business object, so a caller such as InsertData that still needs one must

@@ -151,6 +151,8 @@ Namespace AxDSOFramer
                 Return CStr(progId).StartsWith("Excel.", StringComparison.OrdinalIgnoreCase)
             End If
             Dim ext As String = System.IO.Path.GetExtension(path).ToLowerInvariant()
+            ' A file without an extension is a workbook when it holds an XML Spreadsheet.
+            If ext = "" Then Return File.ReadAllText(path).Contains("urn:schemas-microsoft-com:office:spreadsheet")
             Return ext = ".xls" OrElse ext = ".xlsx" OrElse ext = ".xml" OrElse ext = ".xlt"
         End Function
 

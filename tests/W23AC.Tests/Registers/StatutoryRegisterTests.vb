@@ -51,6 +51,8 @@ Namespace Registers
             Dim saved = Rows("SELECT * FROM Form_SH2")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal(20260502, CInt(saved.Rows(0)("Date_of_Issue")))
+            ' Reloaded after a successful save: the row now carries its stored id.
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
             Assert.Equal("F-7", CStr(grid.Rows(0).Cells(2).Value))
         End Sub
         <Fact>
@@ -70,6 +72,34 @@ Namespace Registers
             Dim saved = Rows("SELECT * FROM " & New W23ACEntity.RegMBP().GetTableName())
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
+        End Sub
+        <Fact>
+        Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
+            Dim bll As New W23ACBLL.Form_SH2_BLL
+            bll.Data_From_SH2.S_No = 1
+            bll.Data_From_SH2.Folio_No = "F-9"
+            bll.Data_From_SH2.P_Name = "A Rao"
+            bll.Data_From_SH2.Date_of_Issue = 20260502
+            bll.AddFrom_SH2()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(1, ex) > 0, ex.DatabaseError & BrasatiaException.BrasatiaException.getObject().DatabaseError)
+            ' The layout is opened from beside the program (the runner's folder under test).
+            Dim shipped As String = IO.Path.Combine(Application.StartupPath, "TemplatesExal")
+            If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TemplatesExal"), shipped)
+            Dim frm = Open(New FrmSHExealReport)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim dso As Object = Field(Of Control)(frm, "tbDoc1_OCX")
+            For i As Integer = 1 To 50
+                Pump()
+                If dso.ActiveDocument IsNot Nothing AndAlso CStr(dso.ActiveDocument.ActiveSheet.Range("C12").Value) <> "" Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal("F-9", CStr(dso.ActiveDocument.ActiveSheet.Range("C12").Value))
+            Assert.Equal("A Rao", CStr(dso.ActiveDocument.ActiveSheet.Range("D12").Value))
+            Dim saved As String = IO.Path.Combine(Folder, "sh2.xls")
+            dso.Save(saved, True)
+            Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
     End Class
 End Namespace
