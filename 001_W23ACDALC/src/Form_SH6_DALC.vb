@@ -155,7 +155,7 @@ Public Class Form_SH6_DALC
                 ' The query list and the name list are paired by position. Query 0 goes with
                 ' the name "RegisterSH_6" when GetDataSet builds the result.
                 Dim index As Integer = alist.Add(strQuery)
-                Dim j As Integer = alistParamater.Add("RegisterSH_6")
+                Dim j As Integer = alistParamater.Add("Form_SH6")
 
                 objRS.CommandType = CommandType.Text
                 objDS = objCon.GetDataSet(objRS, alist, alistParamater)

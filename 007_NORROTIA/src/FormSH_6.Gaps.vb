@@ -4,7 +4,12 @@ Partial Class FormSH_6
     Private Sub ConfigFormDesign(ByVal p1 As Object)
     End Sub
     Friend NotInheritable Class DialogTitle
-        Public Shared UserId As Object
+        ' Every BLL call passes it where the company id goes: the company worked on.
+        Public Shared ReadOnly Property UserId As Integer
+            Get
+                Return gCompanyID
+            End Get
+        End Property
         Public Shared DlgCaptionConfirm As Object
     End Class
     Private _result As System.Windows.Forms.DialogResult

@@ -201,36 +201,36 @@ Public Class FormSH_6
                     ' follows the new row because the grid was cleared first.
                     Dim n As Integer = Me.grd__reg_FormSH2.Rows.Add()
 
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(0).Value = IsNullValue(dr("Id_SH6"), "0")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(1).Value = IsNullValue(dr("NameDirector"), "")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(2).Value = IsNullValue(dr("NumberSharer"), "0")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(0).Value = IsNullValue(dr("Id"), "0")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(1).Value = IsNullValue(dr("Name_of_the_Grant"), "")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(2).Value = IsNullValue(dr("Number_of_Options_granted_to_the_Transferee"), "0")
                     ' A stored date of 0 or null means no date, and the cell shows as empty. Any
                     ' positive number is converted with NumberToDate and shown as dd/MM/yyyy text.
-                    If IsNullValue(dr("Dateoptionvisted"), "0.00") > 0 Then
-                        dateOption = CDec(IsNullValue(dr("Dateoptionvisted"), "0.00"))
+                    If IsNullValue(dr("Date_on_which_the_Option_Vested"), "0.00") > 0 Then
+                        dateOption = CDec(IsNullValue(dr("Date_on_which_the_Option_Vested"), "0.00"))
                         Me.grd__reg_FormSH2.Rows(rowIndex).Cells(4).Value = NumberToDate(dateOption).Date.ToString("dd/MM/yyyy")
                     Else
                         Me.grd__reg_FormSH2.Rows(rowIndex).Cells(4).Value = ""
                     End If
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(5).Value = IsNullValue(dr("OptionExcerisedPeriod"), "")
-                    If IsNullValue(dr("DateOExersised"), "0.00") > 0 Then
-                        dateExercised = CDec(IsNullValue(dr("DateOExersised"), "0.00"))
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(5).Value = IsNullValue(dr("Exercise_Period"), "")
+                    If IsNullValue(dr("Date_on_which_the_Option_was_Exercised"), "0.00") > 0 Then
+                        dateExercised = CDec(IsNullValue(dr("Date_on_which_the_Option_was_Exercised"), "0.00"))
                         Me.grd__reg_FormSH2.Rows(rowIndex).Cells(6).Value = NumberToDate(dateExercised).Date.ToString("dd/MM/yyyy")
                     Else
                         Me.grd__reg_FormSH2.Rows(rowIndex).Cells(6).Value = ""
                     End If
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(7).Value = IsNullValue(dr("OptionExcerised"), "0")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(8).Value = IsNullValue(dr("PriceExcerised"), "0.00")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(9).Value = IsNullValue(dr("NumberShare"), "0")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(7).Value = IsNullValue(dr("Number_of_Options_Exercised"), "0")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(8).Value = IsNullValue(dr("Exercise_Price"), "0.00")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(9).Value = IsNullValue(dr("Number_of_Shares_Arising_as_a_Result_of_Exercise_of_Options"), "0")
 
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(10).Value = IsNullValue(dr("FollionoReg"), "")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(11).Value = IsNullValue(dr("LockInPeriod"), "")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(12).Value = IsNullValue(dr("Optionlapesed"), "0")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(13).Value = IsNullValue(dr("TotalNumoption"), "0.00")
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(14).Value = IsNullValue(dr("AmountFofited"), "0.00")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(10).Value = IsNullValue(dr("Folio_Number_in_the_Register_of_Shareholders"), "")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(11).Value = IsNullValue(dr("Lock_In_Period"), "")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(12).Value = IsNullValue(dr("Number_of_Option_Lapsed"), "0")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(13).Value = IsNullValue(dr("Total_Number_of_Options_in_Force"), "0.00")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(14).Value = IsNullValue(dr("Amount_forfeited"), "0.00")
                     ' Variation and remark text is kept in Tag; Detail_Views then turns it into a
                     ' caption and a tooltip.
-                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(15).Tag = IsNullValue(dr("AnyVariationterm"), "")
+                    Me.grd__reg_FormSH2.Rows(rowIndex).Cells(15).Tag = IsNullValue(dr("Any_variation_in_the_actual_number_of_shares_allotted"), "")
                     Me.grd__reg_FormSH2.Rows(rowIndex).Cells(16).Tag = IsNullValue(dr("Remarks"), "")
                     rowIndex = rowIndex + 1
 

@@ -101,5 +101,24 @@ Namespace Registers
             dso.Save(saved, True)
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
+        <Fact>
+        Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
+            Dim frm = Open(New FormSH_6)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "K Iyer"
+            row.Cells(2).Value = "10"
+            row.Cells(4).Value = New Date(2026, 7, 1)
+            row.Cells(6).Value = New Date(2026, 8, 1)
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM RegisterSH_6")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
+            Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
+        End Sub
     End Class
 End Namespace
