@@ -43,6 +43,7 @@ Partial Public Class DatabaseSetup
     ''' when the command was built, False on failure with details left on the shared error object.
     ''' </summary>
     Public Shared Function GetInsertQuery(ByVal objEntity As Entity_BaseClass, ByRef cmd As OleDbCommand, ByVal TableName As String) As Boolean
+        If String.IsNullOrEmpty(TableName) Then TableName = objEntity.GetTableName() ' no name given: the entity's own table
         Dim Err As Boolean = False
         Dim SqlQueryValues, SqlQueryFields As New System.Text.StringBuilder
         Dim schema As Object
@@ -67,22 +68,22 @@ Partial Public Class DatabaseSetup
                     ' The last field closes both parenthesised lists, and it is checked before the
                     ' id test.
                     If (objEntity.IsLastItem = True) Then
-                        SqlQueryFields.Append("," & objEntity.GetObjName & " )")
+                        SqlQueryFields.Append("," & objEntity.GetFieldName & " )")
                         SqlQueryValues.Append(",? )")
                     Else
                         ' The id column is never written by an insert, and Continue Do also skips
                         ' adding its parameter.
-                        If objEntity.GetObjName.ToString.ToLower = "id" Then
+                        If objEntity.GetFieldName.ToString.ToLower = "id" Then
                             Continue Do
                         Else
                             If nCount = 0 Then
                                 '// Instead of appending Query directly append into Builder
-                                SqlQueryFields.Append(objEntity.GetObjName)
+                                SqlQueryFields.Append(objEntity.GetFieldName)
                                 SqlQueryValues.Append("?")
                                 nCount += 1
                             Else
                                 '// Instead of appending Query directly append into Builder
-                                SqlQueryFields.Append("," & objEntity.GetObjName)
+                                SqlQueryFields.Append("," & objEntity.GetFieldName)
                                 SqlQueryValues.Append(",?")
                             End If
                         End If
@@ -100,7 +101,7 @@ Partial Public Class DatabaseSetup
                     End If
                     ' The parameter is added in the same pass that appends the field name, so its
                     ' position matches that name's place in the values list.
-                    Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetObjName, schema, objEntity.CurrObjOleDataType))
+                    Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetFieldName, schema, objEntity.CurrObjOleDataType))
                 End If
 
             Loop While objEntity.MoveNext
@@ -136,6 +137,7 @@ Partial Public Class DatabaseSetup
     ''' placeholder.
     ''' </summary>
     Public Shared Function GetUpdateQuery(ByVal objEntity As Entity_BaseClass, ByRef cmd As OleDbCommand, ByVal TableName As String) As Boolean
+        If String.IsNullOrEmpty(TableName) Then TableName = objEntity.GetTableName() ' no name given: the entity's own table
         Dim Err As Boolean = False
         Dim SqlQuery As New System.Text.StringBuilder
         Dim num As Integer
@@ -149,17 +151,17 @@ Partial Public Class DatabaseSetup
                 If objEntity.CurrObjOleDataType = OleDb.OleDbType.Date And objEntity.CurrObjVal Is Nothing Then
                     Continue Do
                 Else
-                    If objEntity.GetObjName.ToString.ToLower = "id" Then
+                    If objEntity.GetFieldName.ToString.ToLower = "id" Then
                         ' The id value is kept for the WHERE clause; Continue Do skips both the
                         ' SET entry and the parameter for it.
                         num = objEntity.CurrObjVal
                         Continue Do
                     Else
                         If nCount = 0 Then
-                            SqlQuery.Append(objEntity.GetObjName & "=?")
+                            SqlQuery.Append(objEntity.GetFieldName & "=?")
                             nCount += 1
                         Else
-                            SqlQuery.Append("," & objEntity.GetObjName & "=?")
+                            SqlQuery.Append("," & objEntity.GetFieldName & "=?")
                         End If
                     End If
                 End If
@@ -174,7 +176,7 @@ Partial Public Class DatabaseSetup
                 Else
                     schema = objEntity.CurrObjVal
                 End If
-                Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetObjName, schema, objEntity.CurrObjOleDataType))
+                Dim param As OleDbParameter = cmd.Parameters.Add(AddParameter(" " & objEntity.GetFieldName, schema, objEntity.CurrObjOleDataType))
             Loop While objEntity.MoveNext
             SqlQuery.Append(" WHERE id=?")
             ' Added after all SET parameters so its position lines up with the single "?" at the

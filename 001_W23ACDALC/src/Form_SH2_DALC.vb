@@ -120,7 +120,7 @@ Public Class Form_SH2_DALC
                 ' Reached with Success only if every processed record affected a row, because any
                 ' failure leaves the loop with Failed.
                 connection.Commit()
-                Insert = True
+                Insert = 1 ' success is a count above 0 (True would read as -1)
             Else
                 connection.RollBack()
                 Insert = False
@@ -156,7 +156,7 @@ Public Class Form_SH2_DALC
                 ' The complete SELECT is passed as the where entry and InvoiceDate as the order
                 ' column for GetDataSet to assemble.
                 listWhere.Add(sql)
-                listOrderBy.Add("InvoiceDate")
+                listOrderBy.Add("Table")
 
                 cmd.CommandType = CommandType.Text
                 ds = connection.GetDataSet(cmd, listWhere, listOrderBy)

@@ -549,34 +549,33 @@ CREATE TABLE [CertInfo] (
 
 CREATE TABLE [CHG_7] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [<li field='Id'><input type='Hidden' id='_li_Id' /> </li>] INT DEFAULT 0,
-  [<li field='S_No'><label id='_lbl_S_No'>Sr.No</label> <input type='text' id='_txt_S_No' /></li>] INT DEFAULT 0,
-  [<li field='ChargeId'><label id='_lbl_ChargeId'>Charge Id</label> <input type='text' id='_txt_ChargeId' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Creation'> <label id='_lbl_Date_Creation'>Date of Creation</label><input type='text' id='_txt_Date_Creation' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Date_Ragistrion'><label id='_lbl_Date_Ragistrion'>Date of Registration</label> <input type='text' id='_txt_Date_Ragistrion' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Short_Dec_pro_Chrg'><label id='_lbl_Short_Dec_pro_Chrg'>Short Description of Prop Charge</label> <input type='text' id='_txt_Short_Dec_pro_Chrg' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Period'><label id='_lbl_Period'>Period</label> <input type='text' id='_txt_Period' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Amount'> <label id='_lbl_Amount'>Amount Secured by Cahrge</label> <input type='text' id='_txt_Amount' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Name'> <label id='_lbl_Name'>Name of Secured</label> <input type='text' id='_txt_Name' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Address'> <label id='_lbl_Address'>Credit Address</label><input type='text' id='_txt_Address' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Term_Condition'> <label id='_lbl_Term_Condition'>Term and Codition</label> <input type='text' id='_txt_Term_Condition' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Deciprition'><label id='_lbl_Deciprition'>Decription</label> <input type='text' id='_txt_Deciprition' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Modification'><label id='_lbl_Date_Modification'> Date of Modification</label> <input type='text' id='_txt_Date_Modification' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Date_Modification_reg'> <label id='_lbl_Date_Modification_reg'>Date of Modification regis</label><input type='text' id='_txt_Date_Modification_reg' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Desciprition_Modify'> <label id='_lbl_Desciprition_Modify'>Description of Modif </label><input type='text' id='_txt_Desciprition_Modify' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Particular_Modify'><label id='_lbl_Particular_Modify'>Particular of Modifi</label> <input type='text' id='_txt_Particular_Modify' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Satisfication'><label id='_lbl_Date_Satisfication'>Date of Satisfication </label><input type='text' id='_txt_Date_Satisfication' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Date_reg_Satisfication'> <label id='_lbl_Date_reg_Satisfication'>Date of registration Satisf</label> <input type='text' id='_txt_Date_reg_Satisfication' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Delay_Date'> <label id='_lbl_Delay_Date'>Delay in Filling </label> <input type='text' id='_txt_Delay_Date' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Delay_Fact'> <label id='_lbl_Delay_Fact'>Factor of Delay </label><input type='text' id='_txt_Delay_Fact' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Reasion_Delay'> <label id='_lbl_Reasion_Delay'>Reason For delay of Filling </label><input type='text' id='_txt_Reasion_Delay' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Fyear'><label id='_lbl_Fyear'> F.Year</label> <input type='text' id='_txt_Fyear' /></li>] INT DEFAULT 0,
-  [<li field='FlagC1'><label id='_lbl_FlagC1'>Flag C1</label> <input type='text' id='_txt_FlagC1' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC2'><label id='_lbl_FlagC2'>Flag C2</label> <input type='text' id='_txt_FlagC2' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC3'><label id='_lbl_FlagC3'>Flag C3</label> <input type='text' id='_txt_FlagC3' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagN1'><label id='_lbl_FlagN1'>Flag N1</label><input type='text' id='_txt_FlagN1' /></li>] DOUBLE DEFAULT 0,
-  [<li field='FlagN2'><label id='_lbl_FlagN2'>Flag N2</label> <input type='text' id='_txt_FlagN2' /></li>] DOUBLE DEFAULT 0,
-  [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE DEFAULT 0
+  [S_No] INT DEFAULT 0,
+  [ChargeId] TEXT COLLATE NOCASE,
+  [Date_Creation] DOUBLE DEFAULT 0,
+  [Date_Ragistrion] DOUBLE DEFAULT 0,
+  [Short_Dec_pro_Chrg] TEXT COLLATE NOCASE,
+  [Period] TEXT COLLATE NOCASE,
+  [Amount] DOUBLE DEFAULT 0,
+  [Name] TEXT COLLATE NOCASE,
+  [Address] TEXT COLLATE NOCASE,
+  [Term_Condition] TEXT COLLATE NOCASE,
+  [Deciprition] TEXT COLLATE NOCASE,
+  [Date_Modification] DOUBLE DEFAULT 0,
+  [Date_Modification_reg] DOUBLE DEFAULT 0,
+  [Desciprition_Modify] TEXT COLLATE NOCASE,
+  [Particular_Modify] TEXT COLLATE NOCASE,
+  [Date_Satisfication] DOUBLE DEFAULT 0,
+  [Date_reg_Satisfication] DOUBLE DEFAULT 0,
+  [Delay_Date] DOUBLE DEFAULT 0,
+  [Delay_Fact] TEXT COLLATE NOCASE,
+  [Reasion_Delay] TEXT COLLATE NOCASE,
+  [Fyear] INT DEFAULT 0,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [City] (
@@ -1846,30 +1845,29 @@ CREATE TABLE [Form_MGT_15] (
 
 CREATE TABLE [Form_SH2] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [<li field='Id'><input type='Hidden' id='_li_Id' /> </li>] INT DEFAULT 0,
-  [<li field='S_No'><label id='_lbl_S_No'>Sr.No</label> <input type='text' id='_txt_S_No' /></li>] INT DEFAULT 0,
-  [<li field='Folio_No'><label id='_lbl_Folio_No'>Folio No/DP XX00/00000000</label><input type='text' id='_txt_Folio_No' /> </li>] TEXT COLLATE NOCASE,
-  [<li field='P_Name'> <label id='_lbl_P_Name'>Name of Proposed/Actual Allotee</label><input type='text' id='_txt_P_Name' /> </li>] TEXT COLLATE NOCASE,
-  [<li field='Date_of_Issue'><label id='_lbl_Date_of_Issue'>Date of Issue of share Certificate</label><input type='text' id='_txt_Date_of_Issue' /></li>] INT DEFAULT 0,
-  [<li field='Class_Share'><label id='_lbl_Class_Share'>Class of Shares</label><input type='text' id='_txt_Class_Share' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_original_Share'><label id='_lbl_Date_original_Share'>Date of Original Issue Of share Certif</label><input type='text' id='_txt_Date_original_Share' /></li>] INT DEFAULT 0,
-  [<li field='Original_Share'><label id='_lbl_Original_Share'>Original share certificate </label><input type='text' id='_txt_Original_Share' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Total_Num_Share'><label id='_lbl_Total_Num_Share'>Total Number of Shares</label><input type='text' id='_txt_Total_Num_Share' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Distinctive_From'><label id='_lbl_Distinctive_From'>Distinctive No(from)</label> <input type='text' id='_txt_Distinctive_From' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Distinctive_To'><label id='_lbl_Distinctive_To'>Distinctive No(To)</label><input type='text' id='_txt_Distinctive_To' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Date_Duplicate'><label id='_lbl_Date_Duplicate'>Date of Duplicate Share</label><input type='text' id='_txt_Date_Duplicate' /></li>] INT DEFAULT 0,
-  [<li field='Resion_Duplicate'><label id='_lbl_Resion_Duplicate'>Reason For Duplicate Share</label><input type='text' id='_txt_Resion_Duplicate' /></li>] TEXT COLLATE NOCASE,
-  [<li field='No_Sh_Applicable'><label id='_lbl_No_Sh_Applicable'>Share Duplicate against original share </label><input type='text' id='_txt_No_Sh_Applicable' /></li>] DOUBLE DEFAULT 0,
-  [<li field='Ref_Member'><label id='_lbl_Ref_Member'>Reference to Register of Members</label><input type='text' id='_txt_Ref_Member' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Remarks'><label id='_lbl_Remarks'>Remarks(Eg.Sh lying in Demat A/C )</label><input type='text' id='_txt_Remarks' /></li>] TEXT COLLATE NOCASE,
-  [<li field='Total_No_Sh_Dup'><label id='_lbl_Total_No_Sh_Dup'>Total No Of Shares Duplicate</label><input type='text' id='_txt_Total_No_Sh_Dup' /></li>] DOUBLE DEFAULT 0,
-  [<li field='FYear'><label id='_lbl_FYear'> F.Year</label> <input type='text' id='_txt_FYear' /></li>] INT DEFAULT 0,
-  [<li field='FlagC1'><label id='_lbl_FlagC1'>Flag C1</label> <input type='text' id='_txt_FlagC1' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC2'><label id='_lbl_FlagC2'>Flag C2</label> <input type='text' id='_txt_FlagC2' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagC3'><label id='_lbl_FlagC3'>Flag C3</label> <input type='text' id='_txt_FlagC3' /></li>] TEXT COLLATE NOCASE,
-  [<li field='FlagN1'><label id='_lbl_FlagN1'>Flag N1</label> <input type='text' id='_txt_FlagN1' /></li>] DOUBLE DEFAULT 0,
-  [<li field='FlagN2'><label id='_lbl_FlagN2'>Flag N2</label> <input type='text' id='_txt_FlagN2' /></li>] DOUBLE DEFAULT 0,
-  [<li field='FlagN3'><label id='_lbl_FlagN3'>Flag N3</label> <input type='text' id='_txt_FlagN3' /></li>] DOUBLE DEFAULT 0
+  [S_No] INT DEFAULT 0,
+  [Folio_No] TEXT COLLATE NOCASE,
+  [P_Name] TEXT COLLATE NOCASE,
+  [Date_of_Issue] INT DEFAULT 0,
+  [Class_Share] TEXT COLLATE NOCASE,
+  [Date_original_Share] INT DEFAULT 0,
+  [Original_Share] TEXT COLLATE NOCASE,
+  [Total_Num_Share] DOUBLE DEFAULT 0,
+  [Distinctive_From] TEXT COLLATE NOCASE,
+  [Distinctive_To] TEXT COLLATE NOCASE,
+  [Date_Duplicate] INT DEFAULT 0,
+  [Resion_Duplicate] TEXT COLLATE NOCASE,
+  [No_Sh_Applicable] DOUBLE DEFAULT 0,
+  [Ref_Member] TEXT COLLATE NOCASE,
+  [Remarks] TEXT COLLATE NOCASE,
+  [Total_No_Sh_Dup] DOUBLE DEFAULT 0,
+  [FYear] INT DEFAULT 0,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE,
+  [FlagN1] DOUBLE DEFAULT 0,
+  [FlagN2] DOUBLE DEFAULT 0,
+  [FlagN3] DOUBLE DEFAULT 0
 );
 
 CREATE TABLE [Form_SH7] (
@@ -3263,11 +3261,6 @@ CREATE TABLE [SH_10] (
   [Month] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [SH_2] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [DocumentNo] INT DEFAULT 0
-);
-
 CREATE TABLE [SH_3] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
@@ -3493,10 +3486,6 @@ CREATE TABLE [ShareLedgerFolio] (
   [AmtPaid] DOUBLE DEFAULT 0,
   [Amtdue] DOUBLE DEFAULT 0,
   [ShareAuthCapitalId] INT DEFAULT 0
-);
-
-CREATE TABLE [ShareSchemeApp_Master] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
 
 CREATE TABLE [SigningDate] (
@@ -5156,3 +5145,12 @@ CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Date] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;
+-- Registers
+-- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
+-- and the total as totalnominalvalue.
+CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue] FROM [AuthCapitalMaster];
+-- The share application list and its count read the saved applications as ShareSchemeApp_Master.
+CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
+-- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
+-- names and the issue date as the period's InvoiceDate.
+CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];

@@ -1,0 +1,96 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports WebControl
+Imports Xunit
+
+Namespace Registers
+    ''' <summary>The share registry screens (JOBS.md G), each opened as its M10 launcher opens it.</summary>
+    Public Class ShareRegistryTests
+        Inherits RegisterTestBase
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            Dim parent As New Form With {.IsMdiContainer = True}
+            UnderTest.Add(parent)
+            UnderTest.Add(frm)
+            parent.Show()
+            frm.MdiParent = parent
+            Return frm
+        End Function
+
+        <Fact>
+        Public Sub AuthorisedCapitalSavesAShareClassAndListsIt()
+            Dim frm = Open(New frm_AuthorisedCapital)
+            frm.Sendoption()
+            frm.Show()
+            Pump()
+            Field(Of WebTextBox)(frm, "txt_CategoryofShare").Text = "Equity A"
+            Field(Of WebCombo)(frm, "cmb_Typeofshares").SelectedIndex = 1
+            Field(Of WebCombo)(frm, "cmb_SubTypeEquityShare").SelectedIndex = 1
+            Field(Of DateTimePicker)(frm, "dtp_MeetingDate").Checked = True
+            Field(Of WebTextBox)(frm, "txt_Noofshares").Text = "1000"
+            Field(Of WebTextBox)(frm, "txt_NominalValue").Text = "10"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM AuthCapitalMaster")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal("Equity A", CStr(saved.Rows(0)("shrclassname")))
+            Assert.Equal(1000.0, CDbl(saved.Rows(0)("NoofShare")))
+
+            Dim again = Open(New frm_AuthorisedCapital)
+            again.Sendoption()
+            Dim list = Field(Of ListView)(again, "lst_AuthCap")
+            Assert.Equal(1, list.Items.Count)
+            Assert.Equal("Equity A", list.Items(0).SubItems(3).Text)
+        End Sub
+        Private Sub SaveShareClass(ByVal name As String)
+            Dim bll As New W23ACBLL.AuthCapital_BLL
+            bll.DataAuthcapialMaster.shrclassname = name
+            bll.DataAuthcapialMaster.shrtype = 1
+            bll.DataAuthcapialMaster.NoofShare = 1000
+            bll.AddAuthcapialMaster()
+            bll.AddAuthCapital()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject(), 1))
+        End Sub
+
+        <Fact>
+        Public Sub PaidUpCapitalSavesPerShareClassAndListsIt()
+            SaveShareClass("Equity A")
+            Dim frm = Open(New frm_PaidUpShareCapital)
+            frm.Sendoption()
+            frm.Show()
+            Field(Of ComboBox)(frm, "cmb_ShareClass").SelectedIndex = 0
+            Field(Of TextBox)(frm, "txt_NoofShares").Text = "500"
+            Field(Of TextBox)(frm, "txt_PaidUpVal").Text = "10"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Dim saved = Rows("SELECT * FROM PaidUpShareCapital")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(5000.0, CDbl(saved.Rows(0)("PaidUpTotal")))
+
+            Dim again = Open(New frm_PaidUpShareCapital)
+            again.Sendoption()
+            Dim list = Field(Of ListView)(again, "lst_PaidUp")
+            Assert.Equal("Equity A", list.Items(0).Text)
+            Assert.Equal("500", list.Items(0).SubItems(1).Text)
+        End Sub
+        <Fact>
+        Public Sub ShareApplicationSavesFromTheNewEntryScreenAndTheLauncherThenOffersUpdate()
+            SaveShareClass("Equity A")
+            Dim bll As New W23ACBLL.ShareAppMas_BLL
+            Assert.False(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareApplicationMaster)
+            frm.Sendoption("", 0)
+            frm.Show()
+            Pump()
+            Member(Of WebTextBox)(frm, "txtApplicantName").Text = "R Sharma"
+            Member(Of WebTextBox)(frm, "txtApplicationNo").Text = "A-1"
+            Member(Of WebCombo)(frm, "cmlcategoryofshare").SelectedIndex = 0
+            Member(Of WebTextBox)(frm, "txtSharesApplied").Text = "100"
+            Member(Of Button)(frm, "ButtonCustom1").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM ShareSchemeApp_Master")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
+            Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
+    End Class
+End Namespace

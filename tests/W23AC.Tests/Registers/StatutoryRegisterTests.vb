@@ -1,0 +1,124 @@
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace Registers
+    ''' <summary>The statutory registers (JOBS.md H), each screen opened as its M8 launcher opens it.</summary>
+    Public Class StatutoryRegisterTests
+        Inherits RegisterTestBase
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            UnderTest.Add(frm)
+            Return frm
+        End Function
+
+        <Fact>
+        Public Sub ChargeRegisterSavesARowWhoseDatesComeFromCalendarCells()
+            Dim frm = Open(New FormCHG7)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = 1
+            row.Cells(2).Value = "CH-1"
+            row.Cells(3).Value = New Date(2026, 4, 1)
+            row.Cells(4).Value = New Date(2026, 4, 10)
+            row.Cells(7).Value = "500000"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM CHG_7")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260401L, CLng(saved.Rows(0)("Date_Creation")))
+            ' Saved rows are listed again (the grid's own new row follows them).
+            Assert.Equal("500000", CStr(grid.Rows(0).Cells(7).Value))
+        End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterSavesAndListsItsRows()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = 1
+            row.Cells(2).Value = "F-7"
+            row.Cells(3).Value = "R Sharma"
+            row.Cells(4).Value = New Date(2026, 5, 2)
+            row.Cells(8).Value = 100
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM Form_SH2")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260502, CInt(saved.Rows(0)("Date_of_Issue")))
+            ' Reloaded after a successful save: the row now carries its stored id.
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            Assert.Equal("F-7", CStr(grid.Rows(0).Cells(2).Value))
+        End Sub
+        <Fact>
+        Public Sub LoansRegisterSavesItsRowsButNotTheGridsEmptyNewRow()
+            Dim frm = Open(New Form_MBP)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Field(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "Loan"
+            row.Cells(3).Value = New Date(2026, 6, 1)
+            row.Cells(4).Value = "XYZ Ltd"
+            row.Cells(6).Value = "250000"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM " & New W23ACEntity.RegMBP().GetTableName())
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
+        End Sub
+        <Fact>
+        Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
+            Dim bll As New W23ACBLL.Form_SH2_BLL
+            bll.Data_From_SH2.S_No = 1
+            bll.Data_From_SH2.Folio_No = "F-9"
+            bll.Data_From_SH2.P_Name = "A Rao"
+            bll.Data_From_SH2.Date_of_Issue = 20260502
+            bll.AddFrom_SH2()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(1, ex) > 0, ex.DatabaseError & BrasatiaException.BrasatiaException.getObject().DatabaseError)
+            ' The layout is opened from beside the program (the runner's folder under test).
+            Dim shipped As String = IO.Path.Combine(Application.StartupPath, "TemplatesExal")
+            If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TemplatesExal"), shipped)
+            Dim frm = Open(New FrmSHExealReport)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim dso As Object = Field(Of Control)(frm, "tbDoc1_OCX")
+            For i As Integer = 1 To 50
+                Pump()
+                If dso.ActiveDocument IsNot Nothing AndAlso CStr(dso.ActiveDocument.ActiveSheet.Range("C12").Value) <> "" Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal("F-9", CStr(dso.ActiveDocument.ActiveSheet.Range("C12").Value))
+            Assert.Equal("A Rao", CStr(dso.ActiveDocument.ActiveSheet.Range("D12").Value))
+            Dim saved As String = IO.Path.Combine(Folder, "sh2.xls")
+            dso.Save(saved, True)
+            Assert.Contains("A Rao", IO.File.ReadAllText(saved))
+        End Sub
+        <Fact>
+        Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
+            Dim frm = Open(New FormSH_6)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "K Iyer"
+            row.Cells(2).Value = "10"
+            row.Cells(4).Value = New Date(2026, 7, 1)
+            row.Cells(6).Value = New Date(2026, 8, 1)
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM RegisterSH_6")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
+            Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
+        End Sub
+    End Class
+End Namespace
