@@ -43,7 +43,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("SELECT Company.id AS A23AC_ID_COMPANY, Company.DisplayName AS display_name, Company.CompanyName, AsseesseeLogin.LoginID FROM Company LEFT JOIN AsseesseeLogin ON AsseesseeLogin.AssesseeID = Company.id")
+                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS A23AC_ID_COMPANY, comaster.DisplayName AS display_name, comaster.CompanyName, AsseesseeLogin.LoginID FROM comaster LEFT JOIN AsseesseeLogin ON AsseesseeLogin.AssesseeID = comaster.id")
                 Dim aIndex As Integer = alTable.Add("Company")
 
                 Dim iIndex1 As Integer = alColName.Add("SELECT * FROM Login")
@@ -88,12 +88,12 @@ Imports BrasatiaException
                 Dim loginasse As W23ACEntity.AsseesseeLogin
                 company = alist_Assessee(0)
                 cmd = New OleDbCommand
-                If DatabaseSetup.GetInsertQuery(company, cmd, "Company") Then
+                If DatabaseSetup.GetInsertQuery(company, cmd, "comaster") Then
                     retid = constr.ExecuteNonQuery(cmd)
                     If retid > 0 Then  ' Query Return id 
                         ' This ID is reused below as the link's AssesseeID and is what the method
                         ' returns.
-                        Id = DatabaseSetup.GetNewInsertedID(constr, "Company")
+                        Id = DatabaseSetup.GetNewInsertedID(constr, "comaster")
                         If Id > 0 Then
                             login = alist_Assessee(1)
                             cmd = New OleDbCommand
@@ -162,7 +162,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("SELECT Company.id AS comp_id, Company.DisplayName AS display_name, 0 AS user_no FROM Company")
+                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS comp_id, comaster.DisplayName AS display_name, 0 AS user_no FROM comaster")
                 Dim aIndex As Integer = alTable.Add("Company")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)

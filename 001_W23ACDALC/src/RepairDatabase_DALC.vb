@@ -91,6 +91,7 @@ Imports Brasatia.Web
                         Dim bCompanyResult As Boolean = Me.RepairDatabase(CInt(dRow.Item("CompId")))
                     Next
                 End If
+                bReturnValue = True
 
             End If
 

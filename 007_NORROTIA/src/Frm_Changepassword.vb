@@ -161,7 +161,7 @@ Public Class Frm_Changepassword
 
         updateflag = objToken_BLL.UpdateUser(objEnity, tokenException)
 
-        If updateflag = 1 Then
+        If updateflag = 0 Then
             admin_Pwd = objEnity.Admin_Pwd
             Pwd = objEnity.Pwd
             msg = MessageBox.Show("Password changed sucessfully.", Program.glbmsg, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -89,18 +89,16 @@ Public Class Frm_ProxySettings
             Try
                 System.IO.File.Delete(strProxyPath)
                 'method to create the new Proxy settting xml file on path
-                createProxyXml()
                 Dim dlg As DialogResult
-                dlg = MessageBox.Show("Proxy Settings changed successfully")
+                If createProxyXml() Then dlg = MessageBox.Show("Proxy Settings changed successfully")
             Catch ex As Exception
                 MessageBox.Show("Error Occured while saving the new settings for proxy")
             End Try
         Else
             Try
                 'method to create the new Proxy settting xml file on path
-                createProxyXml()
                 Dim dlg As DialogResult
-                dlg = MessageBox.Show("Proxy Settings changed successfully")
+                If createProxyXml() Then dlg = MessageBox.Show("Proxy Settings changed successfully")
             Catch ex As Exception
 
                 Dim dlg As DialogResult
@@ -110,8 +108,9 @@ Public Class Frm_ProxySettings
 
     End Sub
 
-    Public Sub createProxyXml()
+    Public Function createProxyXml() As Boolean
         Try
+            System.IO.Directory.CreateDirectory(Application.StartupPath & "\SystemData")
 
             Dim builder As New System.Text.StringBuilder
             builder.Append(vbCrLf & "<Proxy>" & vbCrLf & vbTab & "<Settings>")
@@ -125,12 +124,13 @@ Public Class Frm_ProxySettings
             write.Write(builder.ToString())
             write.Close()
             write.Dispose()
+            Return True
 
         Catch ex As Exception
             Dim dlg As DialogResult
             dlg = MessageBox.Show("Error creating the proxy setting file")
         End Try
-    End Sub
+    End Function
 
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
         Me.Close()

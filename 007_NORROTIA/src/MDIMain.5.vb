@@ -256,7 +256,7 @@ Partial Public Class MdiMain
     End Sub
 
     ''' <summary>
-    ''' On Yes, starts UpdateXBRL.exe from the startup folder, maximised, and then End stops this
+    ''' On Yes, starts the updater MCALU.exe (006) from the startup folder, maximised, and then End stops this
     ''' process at once. Closing events for the open forms therefore do not run, and the updater is
     ''' left running on its own. On No, nothing happens.
     ''' </summary>
@@ -265,7 +265,7 @@ Partial Public Class MdiMain
         frmResult = MessageBox.Show("Do you want to close current software and update software", "Alert", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         If frmResult = Windows.Forms.DialogResult.Yes Then
             Dim ProcessID As New Process()
-            ProcessID.StartInfo.FileName = Application.StartupPath + "\UpdateXBRL.exe"
+            ProcessID.StartInfo.FileName = Application.StartupPath + "\MCALU.exe"
             ProcessID.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
             ProcessID.Start()
             End

@@ -540,8 +540,8 @@ Partial Public Class MdiMain
         dsUser = objToken.GetUser()
         objToken = Nothing
         If (dsUser IsNot Nothing) Then
-            If (dsUser.Tables("Tbl_User") IsNot Nothing) Then
-                If (dsUser.Tables("Tbl_User").Rows.Count > 0) Then
+            If (dsUser.Tables(Constants.USERS_TABLE) IsNot Nothing) Then
+                If (dsUser.Tables(Constants.USERS_TABLE).Rows.Count > 0) Then
                     Dim resExists As DialogResult = MessageBox.Show("User already exists.", CompName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
@@ -553,13 +553,13 @@ Partial Public Class MdiMain
 
     Private Sub mnu_ChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_ChangePassword.Click
         frmAdminPwd = New frm_AdminPwd
-        frmAdminPwd.SendOption(1, 1, "CHANGEPWD")
+        frmAdminPwd.SendOption(1, 1, "Change_Pwd")
         frmAdminPwd.ShowDialog()
     End Sub
 
     Private Sub mnu_ResetPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_ResetPassword.Click
         frmAdminPwd = New frm_AdminPwd
-        frmAdminPwd.SendOption(2, 1, "RESETPWD")
+        frmAdminPwd.SendOption(2, 1, "Change_Pwd")
         Dim res As DialogResult = frmAdminPwd.ShowDialog()
     End Sub
 
@@ -587,7 +587,7 @@ Partial Public Class MdiMain
 
     Private Sub mnu_AdminSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_AdminSettings.Click
         frmAdminPwd = New frm_AdminPwd
-        frmAdminPwd.SendOption(3, 1, "ADMIN")
+        frmAdminPwd.SendOption(3, 1, "SyncTime")
         Dim res As DialogResult = frmAdminPwd.ShowDialog()
     End Sub
 
@@ -610,6 +610,7 @@ Partial Public Class MdiMain
     End Sub
 
     Private Sub mnu_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_Help.Click
+        HelpFileToolStripMenuItem_Click(sender, e)
     End Sub
 
 #End Region

@@ -99,7 +99,8 @@ Partial Class MdiMain
     End Property
     Friend Sub Gform3B(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
     End Sub
-    Friend gstrAppHelpFiles As Object
+    ' The help file under the startup folder (shipped as HelpFile\Help.pdf).
+    Friend gstrAppHelpFiles As Object = "\HelpFile\Help.pdf"
     Friend Const gstrAppSignActase As String = ""
     Friend Const gstrAppVerion As String = ""
     ' The financial year worked on.

@@ -6,12 +6,14 @@ Partial Class frm_AdminPwd
     Friend Sub EndApplication()
         Application.Exit()
     End Sub
-    Friend Const gc_ActiveCertificateFile As String = ""
+    ' The list of installed certificates that frm_CertList keeps under TempFiles.
+    Friend Const gc_ActiveCertificateFile As String = "\TempFiles\CertInstall.xml"
     ' Message boxes carry the program name as their title.
     Friend ReadOnly Property gc_ApplicationTitle As String
         Get
             Return M_APP_NAME
         End Get
     End Property
-    Friend Const gc_TempFileLocation As String = ""
+    ' The temporary folder beside the exe that frm_CertList uses.
+    Friend Const gc_TempFileLocation As String = "\TempFiles"
 End Class

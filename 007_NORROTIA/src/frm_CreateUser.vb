@@ -48,7 +48,7 @@ Public Class frm_CreateUser
         End If
         Try
             ' A fresh exception holder is handed to InsertUser for each save, and its
-            ' DatabaseError is read only when the result is neither 1 nor -1.
+            ' DatabaseError is read only when the result is neither 0 nor 6.
             ex = BrasatiaException.BrasatiaException.getNewObject
             Dim login_ent = New W23ACEntity.Login_Entity
             login_ent.UserID = EncriptDecript.Encrypt(txt_UserName.Text)
@@ -59,12 +59,12 @@ Public Class frm_CreateUser
             login_ent.email = EncriptDecript.Encrypt(CStr(IIf(txt_Email.Text.Trim.Length = 0, "&nbsp", txt_Email.Text)))
             Dim token_bll = New W23ACBLL.Token_BLL
             Dim retval As Integer = 0
-            ' The result codes are: 1 means the user was added, -1 means the user already exists,
-            ' and any other value is reported as a database error.
+            ' The result codes (StorePFX.InsertUser): 0 means the user was added, 6 means the user
+            ' already exists, and any other value is reported as a database error.
             retval = token_bll.InsertUser(login_ent, ex)
-            If retval = 1 Then
+            If retval = 0 Then
                 Dim result = MessageBox.Show("تم إضافة المستخدم بنجاح", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ElseIf retval = -1 Then
+            ElseIf retval = 6 Then
                 Dim result = MessageBox.Show("مستخدم موجود بالفعل", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
                 Dim result = MessageBox.Show("problem in inserting user" & ex.DatabaseError, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Error)

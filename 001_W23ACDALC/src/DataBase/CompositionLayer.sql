@@ -5123,3 +5123,7 @@ CREATE TABLE [YearMaster] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [fromdate] DATETIME
 );
+
+-- Utilities
+-- The company register the repair pass walks: one row per company with its id.
+CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];

@@ -1,0 +1,151 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace Utilities
+    ''' <summary>
+    ''' The utility jobs of the main window (users, admin password options, proxy settings, repair,
+    ''' help, live update, backup and restore, certificates, PDFs), each on its own temp database.
+    ''' </summary>
+    Public Class UtilityJobsTests
+        Implements IDisposable
+
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 200}
+        Private ReadOnly m_UnderTest As New List(Of Form)
+        ' The texts of the message boxes closed, in order.
+        Private ReadOnly m_Messages As New List(Of String)
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "UtilityJobsTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        ' The admin password a test types into frm_AdminPwd when a launcher opens it.
+        Private m_AdminPassword As String
+        ' The dialogs closed, by type name.
+        Private ReadOnly m_Dialogs As New List(Of String)
+        Private ReadOnly m_Typed As New List(Of Form)
+
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If m_UnderTest.Contains(f) Then Continue For
+                If TypeOf f Is frm_AdminPwd AndAlso m_AdminPassword IsNot Nothing AndAlso Not m_Typed.Contains(f) Then
+                    m_Typed.Add(f)
+                    Field(Of TextBox)(f, "tx_password").Text = m_AdminPassword
+                    f.BeginInvoke(New MethodInvoker(AddressOf Field(Of Button)(f, "btn_Submit").PerformClick))
+                    Continue For
+                End If
+                m_UnderTest.Add(f)
+                m_Dialogs.Add(f.GetType().Name)
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                If text IsNot Nothing Then m_Messages.Add(CStr(text.GetValue(f)))
+                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+            Next
+        End Sub
+
+        Private Shared Sub Launch(ByVal main As MdiMain, ByVal handler As String)
+            GetType(MdiMain).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {main, EventArgs.Empty})
+        End Sub
+
+        Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+            Return DirectCast(form.Controls.Find(name, True)(0), T)
+        End Function
+
+        Private Function Open(Of T As {Form, New})() As T
+            Dim f As New T
+            m_UnderTest.Add(f)
+            f.Show()
+            Application.DoEvents()
+            Return f
+        End Function
+
+        Private Sub SaveUser(ByVal form As Form, ByVal name As String)
+            Field(Of TextBox)(form, "txt_UserName").Text = name
+            Field(Of TextBox)(form, "txt_Password").Text = "pw1"
+            Field(Of TextBox)(form, "txt_conf_pass").Text = "pw1"
+            Field(Of TextBox)(form, "txt_admin_pass").Text = "adm1"
+            Field(Of TextBox)(form, "txt_admin_Conf_pass").Text = "adm1"
+            Field(Of Button)(form, "Btn_Save").PerformClick()
+        End Sub
+
+        <Fact>
+        Public Sub CreateUserAddsTheUserOnceAndRefusesTheSameNameAgain()
+            Dim form = Open(Of frm_CreateUser)()
+            SaveUser(form, "clerk")
+            SaveUser(form, "clerk")
+            form.Close()
+            Assert.Equal({"تم إضافة المستخدم بنجاح", "مستخدم موجود بالفعل"}, m_Messages.ToArray())
+            Dim users As DataSet = New W23ACBLL.Token_BLL().GetUser()
+            Assert.Equal(1, users.Tables(NORROTIA.Constants.USERS_TABLE).Rows.Count)
+        End Sub
+
+        <Fact>
+        Public Sub AdminPasswordOptionsOpenTheirScreensAfterTheRightPassword()
+            Dim form = Open(Of frm_CreateUser)()
+            SaveUser(form, "clerk")
+            form.Close()
+            m_Messages.Clear()
+            m_Dialogs.Clear()
+            m_AdminPassword = "adm1"
+            Dim main As New MdiMain
+            Launch(main, "mnu_ChangePassword_Click")
+            Launch(main, "mnu_ResetPassword_Click")
+            Launch(main, "mnu_AdminSettings_Click")
+            Assert.Equal({"Frm_Changepassword", "Frm_Changepassword", "Frm_UnisTime"}, m_Dialogs.ToArray())
+            Assert.Empty(m_Messages)
+        End Sub
+
+        <Fact>
+        Public Sub ProxySettingsAreWrittenAndReadBack()
+            Dim folder As String = Path.Combine(Application.StartupPath, "SystemData")
+            If Directory.Exists(folder) Then Directory.Delete(folder, True)
+            Dim form = Open(Of Frm_ProxySettings)()
+            Field(Of TextBox)(form, "WebTextBox1").Text = "8080"
+            Field(Of TextBox)(form, "WebTextBox2").Text = "proxyuser"
+            Field(Of TextBox)(form, "WebTextBox4").Text = "127.0.0.1"
+            Field(Of Button)(form, "btn_Save").PerformClick()
+            form.Close()
+            Assert.Equal({"Proxy Settings changed successfully"}, m_Messages.ToArray())
+            form = Open(Of Frm_ProxySettings)()
+            Assert.Equal("8080", Field(Of TextBox)(form, "WebTextBox1").Text)
+            Assert.Equal("127.0.0.1", Field(Of TextBox)(form, "WebTextBox4").Text)
+            form.Close()
+            Directory.Delete(folder, True)
+        End Sub
+
+        <Fact>
+        Public Sub RepairWalksTheCompanyRegisterAndReportsSuccess()
+            Dim bll As New W23ACBLL.CompanyMaster
+            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.AddCompanyList()
+            bll.AddLogin()
+            bll.AddCompanyMaster()
+            bll.AddRegisterofficeAdd()
+            bll.AddCorporateofficeAdd()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.True(CBool(New W23ACBLL.UpdateDatabase_BLL().RepairDatabase()))
+        End Sub
+
+        <Fact>
+        Public Sub HelpFileShipsWhereTheHelpMenuLooksForIt()
+            Dim main As New MdiMain
+            Dim help As Object = GetType(MdiMain).GetField("gstrAppHelpFiles", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main)
+            Assert.True(File.Exists(AppDomain.CurrentDomain.BaseDirectory & CStr(help).Replace("\"c, Path.DirectorySeparatorChar)))
+        End Sub
+    End Class
+End Namespace
