@@ -43,7 +43,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS A23AC_ID_COMPANY, comaster.DisplayName AS display_name, comaster.CompanyName, AsseesseeLogin.LoginID FROM comaster LEFT JOIN AsseesseeLogin ON AsseesseeLogin.AssesseeID = comaster.id")
+                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS A23AC_ID_COMPANY, comaster.DisplayName AS display_name, comaster.CompanyName, Assessee.LoginID FROM comaster LEFT JOIN Assessee ON Assessee.AssesseeID = comaster.id")
                 Dim aIndex As Integer = alTable.Add("Company")
 
                 Dim iIndex1 As Integer = alColName.Add("SELECT * FROM Login")
@@ -108,7 +108,7 @@ Imports BrasatiaException
                                         loginasse.AssesseeID = Id
                                         loginasse.LoginID = Logid
                                         cmd = New OleDbCommand
-                                        If DatabaseSetup.GetInsertQuery(loginasse, cmd, "AsseesseeLogin") Then  'For Diffrent  States
+                                        If DatabaseSetup.GetInsertQuery(loginasse, cmd, "Assessee") Then  'For Diffrent  States
                                             If constr.ExecuteNonQuery(cmd) > 0 Then
                                                 webex.Message = W23ACIC.CommonMessages.Err_1
                                             Else
@@ -162,7 +162,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS comp_id, comaster.DisplayName AS display_name, 0 AS user_no FROM comaster")
+                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS comp_id, comaster.DisplayName AS display_name, 0 AS user_no, comaster.CompanyName AS [Company Name] FROM comaster")
                 Dim aIndex As Integer = alTable.Add("Company")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)

@@ -34,7 +34,7 @@ Public Class frm_restoredataBase
     Dim VhPath As String
     ''' <summary>
     ''' VhTempsetBackUP holds the assessee and login tables read from the extracted folder;
-    ''' VhTempSetRestore holds Company_List.xml when the backup contains it.
+    ''' VhTempSetRestore holds the backup's Assessee.xml (comp_id, CompanyID) when it contains it.
     ''' </summary>
     Dim VhTempsetBackUP, VhTempSetRestore As DataSet
     Private VhFileSystemObject As FileSystemObject
@@ -226,8 +226,8 @@ Public Class frm_restoredataBase
                                 VhFileSystemObject = New FileSystemObject()
                                 ' The data file is renamed from the backup ID to the new ID,
                                 ' overwriting any existing file. For example, ID 5 inserted as 12
-                                ' copies 5.xbrl to 12.xbrl in the startup folder.
-                                VhFileSystemObject.CopyFile(Application.StartupPath & "\" & ID & ".xbrl", Application.StartupPath & "\" & Vh_Assesseeid & ".xbrl", True)
+                                ' copies the backup's 5.mdb to 12.mdb in the startup folder.
+                                VhFileSystemObject.CopyFile(Application.StartupPath & "\backup_Company\" & ID & ".mdb", Application.StartupPath & "\" & Vh_Assesseeid & ".mdb", True)
                             End If
                         Else
 
@@ -314,7 +314,7 @@ Public Class frm_restoredataBase
                                 Vh_Assesseeid = VhlBackUp_BLL.InsertAssesse(VhBrasatiaException)
                                 If Vh_Assesseeid >= 0 Then
                                     VhFileSystemObject = New FileSystemObject()
-                                    VhFileSystemObject.CopyFile(Application.StartupPath & "\" & ID & ".xbrl", Application.StartupPath & "\" & Vh_Assesseeid & ".xbrl", True)
+                                    VhFileSystemObject.CopyFile(Application.StartupPath & "\backup_Company\" & ID & ".mdb", Application.StartupPath & "\" & Vh_Assesseeid & ".mdb", True)
                                 End If
                             Else
 
@@ -383,7 +383,7 @@ Public Class frm_restoredataBase
                     Vh_Assesseeid = VhlBackUp_BLL.InsertAssesse(VhBrasatiaException)
                     If Vh_Assesseeid >= 0 Then
                         VhFileSystemObject = New FileSystemObject()
-                        VhFileSystemObject.CopyFile(Application.StartupPath & "\" & ID & ".xbrl", Application.StartupPath & "\" & Vh_Assesseeid & ".xbrl", True)
+                        VhFileSystemObject.CopyFile(Application.StartupPath & "\backup_Company\" & ID & ".mdb", Application.StartupPath & "\" & Vh_Assesseeid & ".mdb", True)
                     End If
 
                 End If
@@ -484,12 +484,12 @@ Public Class frm_restoredataBase
             _zip.DecompressZipSell32(Application.StartupPath + "\Restore_Company.zip", Application.StartupPath + "\backup_Company")
             _zip = Nothing
 
-            ' Layout with Assessee.xml: company IDs come from Company_List.xml, and names come
-            ' from the matching row of the "assesse" table.
+            ' Layout with Assessee.xml (the server's backup): company IDs come from Assessee.xml, and
+            ' names from the matching row of the backup database's Company table.
             If File.Exists(Application.StartupPath + "\backup_Company\" + "Assessee.xml") Then
-                VhTempsetBackUP = VhlBackUp_BLL.GetTempDataAssessee(Application.StartupPath + "\backup_Company")
-                If File.Exists(Application.StartupPath + "\backup_Company\" + "Company_List.xml") Then
-                    VhTempSetRestore.ReadXml(Application.StartupPath + "\backup_Company\" + "Company_List.xml")
+                VhTempsetBackUP = VhlBackUp_BLL.GetTempDataAssessee(Application.StartupPath + "\backup_Company\Organisation.mdb")
+                If File.Exists(Application.StartupPath + "\backup_Company\" + "Assessee.xml") Then
+                    VhTempSetRestore.ReadXml(Application.StartupPath + "\backup_Company\" + "Assessee.xml")
                     If Not VhTempsetBackUP Is Nothing Then
                         If Not VhTempSetRestore Is Nothing Then
                             lvw_filetorestore.Items.Clear()
@@ -497,7 +497,7 @@ Public Class frm_restoredataBase
                                 ' The filter expression is built by string concatenation. Only the
                                 ' first matching row is used, and an empty match throws into the
                                 ' outer Catch.
-                                Dim VhrName As DataRow() = VhTempsetBackUP.Tables("assesse").Select("Assessee_Company_" & vhrw.Item("companyid"))
+                                Dim VhrName As DataRow() = VhTempsetBackUP.Tables("Company").Select("A23AC_ID_COMPANY=" & vhrw.Item("companyid"))
                                 Dim vhlvcompany As ListViewItem = lvw_filetorestore.Items.Add(VhModule.VhNullConv(vhrw(clCompanycompanyid)))
                                 vhlvcompany.SubItems.Add(VhModule.VhNullConv(VhrName(0)(clCompanyDisplayName)))
                                 vhlvcompany.SubItems.Add(VhModule.VhNullConv(VhrName(0)(clCompanyName), "Text"))
@@ -519,7 +519,7 @@ Public Class frm_restoredataBase
                 ' Layout without Assessee.xml: each row of the first table returned is listed
                 ' directly, using its own BLL instance, released afterwards.
                 VhlBackUp_BLL = New BackUp_BLL()
-                VhTempsetBackUP = VhlBackUp_BLL.GetTempDataAssessee(Application.StartupPath + "\backup_Company")
+                VhTempsetBackUP = VhlBackUp_BLL.GetTempDataAssessee(Application.StartupPath + "\backup_Company\Organisation.mdb")
                 VhlBackUp_BLL = Nothing
                 lvw_filetorestore.Items.Clear()
                 If Not VhTempsetBackUP Is Nothing Then

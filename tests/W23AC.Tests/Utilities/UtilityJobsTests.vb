@@ -128,16 +128,30 @@ Namespace Utilities
             Directory.Delete(folder, True)
         End Sub
 
-        <Fact>
-        Public Sub RepairWalksTheCompanyRegisterAndReportsSuccess()
+        ' A company saved as the company master saves it.
+        Private Shared Sub SeedCompany()
             Dim bll As New W23ACBLL.CompanyMaster
             bll.Data_CompanyList.CompanyName = "Acme Private Limited"
+            bll.Data_CompanyList.DisplayName = "Acme"
             bll.AddCompanyList()
             bll.AddLogin()
             bll.AddCompanyMaster()
             bll.AddRegisterofficeAdd()
             bll.AddCorporateofficeAdd()
             Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
+
+        Private Shared Function WaitForItems(ByVal list As ListView) As ListView.ListViewItemCollection
+            Dim until As Date = Now.AddSeconds(10)
+            While list.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            End While
+            Return list.Items
+        End Function
+
+        <Fact>
+        Public Sub RepairWalksTheCompanyRegisterAndReportsSuccess()
+            SeedCompany()
             Assert.True(CBool(New W23ACBLL.UpdateDatabase_BLL().RepairDatabase()))
         End Sub
 
@@ -146,6 +160,41 @@ Namespace Utilities
             Dim main As New MdiMain
             Dim help As Object = GetType(MdiMain).GetField("gstrAppHelpFiles", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main)
             Assert.True(File.Exists(AppDomain.CurrentDomain.BaseDirectory & CStr(help).Replace("\"c, Path.DirectorySeparatorChar)))
+        End Sub
+
+        <Fact>
+        Public Sub BackupListsTheCompaniesAndRestoreAddsTheBackedUpCompanyAgain()
+            SeedCompany()
+            Dim backup = Open(Of WMCASRV.frm_Backuprestore)()
+            Dim listed = WaitForItems(Field(Of ListView)(backup, "BackupListView"))
+            Assert.Equal({"1", "Acme"}, listed(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(2).Select(Function(i) i.Text).ToArray())
+            backup.Close()
+            ' What the Backup button writes for the ticked company once the file is chosen.
+            Dim file As String = Path.Combine(m_Folder, "Acme.cda")
+            Assert.True(App.Buffers.AppSession.BackupFinancialYear(file, New List(Of WMCASRV.ClientBackup) From {New WMCASRV.ClientBackup With {.CompId = 1, .DisplayName = "Acme"}}))
+
+            ' Restore into an empty database.
+            Directory.CreateDirectory(Path.Combine(m_Folder, "Empty"))
+            IO.File.Copy(Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"), Path.Combine(m_Folder, "Empty", "CompositionLayer.sql"))
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "Empty", "CompositionLayer.mdb")
+            Dim restore As New frm_restoredataBase
+            m_UnderTest.Add(restore)
+            restore.SendOption()
+            Field(Of TextBox)(restore, "txt_path").Text = file
+            restore.Show()
+            Dim rows = WaitForItems(Field(Of ListView)(restore, "lvw_filetorestore"))
+            Assert.Equal({"1", "Acme", "Acme Private Limited"}, rows(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(3).Select(Function(i) i.Text).ToArray())
+            rows(0).Checked = True
+            Field(Of Button)(restore, "btn_Backup").PerformClick()
+            Dim companies = WaitForItems(Field(Of ListView)(restore, "lvw_list"))
+            restore.Close()
+            Assert.Equal("Acme", companies(0).SubItems(1).Text)
+            Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, companies(0).Text & ".mdb")))
+            For Each leftOver As String In {"backup_Company", "Restore_Company"}
+                If Directory.Exists(Path.Combine(Application.StartupPath, leftOver)) Then Directory.Delete(Path.Combine(Application.StartupPath, leftOver), True)
+            Next
+            IO.File.Delete(Path.Combine(Application.StartupPath, "Restore_Company.zip"))
+            IO.File.Delete(Path.Combine(Application.StartupPath, companies(0).Text & ".mdb"))
         End Sub
     End Class
 End Namespace
