@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Restore Certificate: puts a certificate store backup (made by Backup Certificate) back in
-''' place of DataBase\Envir.certif beside the exe.
+''' place of the certificate store (AppSession.CertificateStorePath).
 ''' </summary>
 Public Class frm_DBBackup
     Inherits System.Windows.Forms.Form

@@ -55,10 +55,10 @@ Namespace Global.App.Buffers
             End Try
         End Function
 
-        ''' <summary>The certificate store beside the exe (DataBase\Envir.certif).</summary>
+        ''' <summary>The certificate store: the database StorePFX keeps the certificates and users in (DatabaseSetup.DBPath).</summary>
         Public Shared ReadOnly Property CertificateStorePath() As String
             Get
-                Return Path.Combine(System.Windows.Forms.Application.StartupPath, W23ACDALC.DatabaseSetup.DBCertificate)
+                Return W23ACDALC.DatabaseSetup.DBPath
             End Get
         End Property
 

@@ -196,5 +196,21 @@ Namespace Utilities
             IO.File.Delete(Path.Combine(Application.StartupPath, "Restore_Company.zip"))
             IO.File.Delete(Path.Combine(Application.StartupPath, companies(0).Text & ".mdb"))
         End Sub
+
+        <Fact>
+        Public Sub CertificateBackupCopiesTheStoreAndRestorePutsItBack()
+            Dim form = Open(Of frm_CreateUser)()
+            SaveUser(form, "clerk")
+            ' Backup Certificate saves a copy of the store to the file chosen.
+            Dim file As String = Path.Combine(m_Folder, "Envir.certif")
+            IO.File.Copy(App.Buffers.AppSession.CertificateStorePath, file)
+            SaveUser(form, "second")
+            form.Close()
+            Assert.Equal(2, New W23ACBLL.Token_BLL().GetUser().Tables(0).Rows.Count)
+            Dim restore = Open(Of WMCASRV.frm_DBBackup)()
+            restore.Controls.OfType(Of TextBox)().Single().Text = file
+            restore.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Restore").PerformClick()
+            Assert.Equal(1, New W23ACBLL.Token_BLL().GetUser().Tables(0).Rows.Count)
+        End Sub
     End Class
 End Namespace
