@@ -570,10 +570,13 @@ Public Class StorePFX
             If objConnection.Open Then
                 objcmd = New OleDbCommand()
                 objcmd.CommandType = CommandType.Text
-                Mappingtable.Add("SerialNo")
+                Mappingtable.Add("CertInfo.SerialNo")
                 Fieldtable.Add("CertInfo")
                 Mappingtable.Add("*")
                 Fieldtable.Add("CertData")
+                ' One row per certificate under the names the certificate list reads.
+                Mappingtable.Add("*")
+                Fieldtable.Add("pfxinfo")
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception

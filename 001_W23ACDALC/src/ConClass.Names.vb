@@ -33,6 +33,8 @@ Partial Public Class ConClass
         If System.Text.RegularExpressions.Regex.IsMatch(rest, "^(like |=|<|>|in ?\(|is |between |not )") Then Return "SELECT * FROM " & t & " WHERE " & q
         If lower.Contains(" from ") Then Return "SELECT " & q
         If q.EndsWith(".*") AndAlso Not q.Contains(",") Then Return "SELECT " & q & " FROM " & q.Substring(0, q.Length - 2)
+        ' One column of the table named, given as "Table.Column" ("Company.Status" of Company).
+        If t <> "" AndAlso q.StartsWith(t & ".", StringComparison.OrdinalIgnoreCase) AndAlso System.Text.RegularExpressions.Regex.IsMatch(q, "^[\w\.]+$") Then Return "SELECT " & q & " FROM " & t
         Return q
     End Function
 End Class

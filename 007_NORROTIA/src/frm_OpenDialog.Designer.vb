@@ -129,6 +129,7 @@ Partial Class frm_OpenDialog
         Me.GroupBox1.Controls.Add(Me.txt_Path)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.txt_Pwd)
+        Me.GroupBox1.Controls.Add(Me.btn_Browse)
         Me.GroupBox1.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox1.ForeColor = System.Drawing.Color.Black
         Me.GroupBox1.Location = New System.Drawing.Point(62, 87)

@@ -56,9 +56,8 @@ Public Class frm_OpenDialog
         Dim store As New X509Store(StoreName.My, StoreLocation.CurrentUser)
         store.Open(OpenFlags.ReadWrite)
         Try
-            Dim x509 As New X509Certificate2
             ' Enter the path for the PFX certificate file. Be sure to use a password for your certificate.
-            x509.Import(txt_Path.Text, txt_Pwd.Text, X509KeyStorageFlags.MachineKeySet Or X509KeyStorageFlags.PersistKeySet)
+            Dim x509 As New X509Certificate2(txt_Path.Text, txt_Pwd.Text, X509KeyStorageFlags.MachineKeySet Or X509KeyStorageFlags.PersistKeySet)
             Dim objCert As New W23ACEntity.Certificate
             Dim bytDocument() As Byte = System.IO.File.ReadAllBytes(txt_Path.Text)
             Dim compressedData() As Byte = WebUtilCs.DataSetCodec.CompressByte(bytDocument)
@@ -76,9 +75,9 @@ Public Class frm_OpenDialog
             Dim objToken As New W23ACBLL.Token_BLL
             objEx = BrasatiaException.BrasatiaException.getNewObject
             Dim result As Integer = objToken.InsertPFX(objCert, objCertInfo, objEx)
-            ' InsertPFX signals failure with 0; any other value counts as success and closes the
-            ' dialog.
-            If result = 0 Then
+            ' InsertPFX (StorePFX) signals success with 0; any other value (4 already imported, 1 or
+            ' 2 failure) is an error.
+            If result <> 0 Then
                 MessageBox.Show("Error occured while importing the certificate", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 Dim ans As DialogResult = MessageBox.Show("Certificate imported successfully", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)

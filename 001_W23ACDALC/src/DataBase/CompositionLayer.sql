@@ -5127,3 +5127,10 @@ CREATE TABLE [YearMaster] (
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.
 CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];
+-- The certificate list (frm_CertList): one row per imported certificate; dates as ticks.
+CREATE VIEW [pfxinfo] AS SELECT CertInfo.SerialNo AS CinID, CertInfo.Name AS [Company Name],
+  CAST(CertInfo.ValidFrom * 864000000000 + 599264352000000000 AS INTEGER) AS INSLDATE,
+  CAST(CertInfo.ValidTo * 864000000000 + 599264352000000000 AS INTEGER) AS EXPDATE,
+  CertInfo.IssuerName AS CERTDEPT, CertInfo.CertPwd AS DESCR, CertData.Id AS [Certificate Name],
+  '' AS Description, CertData.Id AS FIRMID, CertData.Id AS CERTID, 0 AS VALIDITYHOURS, CertInfo.Id AS CERTENTITYID
+  FROM CertData INNER JOIN CertInfo ON CertInfo.CertID = CertData.Id;

@@ -212,5 +212,49 @@ Namespace Utilities
             restore.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Restore").PerformClick()
             Assert.Equal(1, New W23ACBLL.Token_BLL().GetUser().Tables(0).Rows.Count)
         End Sub
+
+        ' A self-signed certificate and key (openssl, password "secret"), subject C=IN, O=Acme Private Limited, CN=Acme Signer.
+        Private Const Pfx As String =
+                "MIIGWQIBAzCCBh8GCSqGSIb3DQEHAaCCBhAEggYMMIIGCDCCAwcGCSqGSIb3DQEHBqCCAvgwggL0AgEAMIIC7QYJKoZIhvcNAQcB" &
+                "MBwGCiqGSIb3DQEMAQYwDgQI3X2YlJE6PiMCAggAgIICwAGfwspRi3FemAW9FxZ1d4Vv6yWRqUn5dHMJ5x9bY5ffteDILTOuAHgS" &
+                "HpX3CUVWHZkG/AcaRnLvk1zV7Ai3tM2rx5BaFgeHsIYmnDWU1D6nl7crfHuejEdfm2lFrS/i1nQjHYb1dDd8pJCid1zcsto3ui1p" &
+                "XGZkkadqEs75EbbHcRoB9+/wBnOy4KKyLJpi5gWoVzuH+lC1yIt8pn1kE7AGy36nl0Rybij6q6douTNgNkASGQYGnjdb9Rjyb372" &
+                "oNIDWzmmHX+TEZI6uUyW1TowMHXLpJaWs2BaLy9YUu8J6MpN+oGL3niLhVKwPRoTqOoCHo/XUiq/OlqIxx6og3dkRl0761PpnNGh" &
+                "YHC/zxgxor9fA1fPdis7gm2lulBs0SA0BVVYV2UbbC5SGI3gfOkfkH/UzyHhy6EV386eFJit/WhswJlh+lJOc95/sjtb/W/FuFt/" &
+                "4cv/7lD9hj0qUfiTk56cSXX3Qhm5RrWz8V5z9P+20hGkGrEntrv/e+Q4SL5SxK62A+Qsx8z+bDNJxcHCSZq1Z9+xPJvzGUhibVd0" &
+                "mHBc2jnJcJ9JrW9EeQWInljfmbzWf9V+AqMHBBCm0bFlnWA5UXcec3WwGDeJLQZAcpe5HW/9OmLHdhI+wcwmb9hdLUruMcEl1naV" &
+                "uQbnFYif7qLQXw4m5BLd18xgbLWDWbJpWWdrsUVNdtMjq0CaCpiKQ0e6S6KgpZimUxUShZWf3Lt1xpEJ0u/BPv/MjxdtEnXPUrQF" &
+                "X6S2utLkufk5q6dp1gZuSkwrIkkjsv0ex9oTyjj0wzud1t5vE41/C/+/rhxHTucqliSx++ql4gPzvfTOuYHk0u4uTuda8RyL0GZB" &
+                "dXC9rqW4JxqhNXf8cGjAIN81phMSIRDUV3OyqvwSUSpryfGYhJZXfkKPB8acPQAtQcZxSxvYHGfdx17yFaiPMIIC+QYJKoZIhvcN" &
+                "AQcBoIIC6gSCAuYwggLiMIIC3gYLKoZIhvcNAQwKAQKgggKmMIICojAcBgoqhkiG9w0BDAEDMA4ECLryX9ZQUw9vAgIIAASCAoA1" &
+                "yiOrTOjS3LEd4o5Y9T6c6DLnWF+kh3iyTRdb198iih/bkBtOniKNX+PEpg3eWCY4+oIfZXnO+S+wFDzhmQNfxFiwjKx02gnaTsXG" &
+                "52zr92Xbo8CMOz0oYPJBCqUvmYs0TatsPJ5+ojp62a2JIyKwpYiDWYQEMajkiXRCDEG3lbmiAcin2dVPUc7C/5OYu/wPq6Ws4GcU" &
+                "pNDlZvy4Byt9RYwz8a7jebhBG8myUi/F6cGWJUIbvYOb6pjw1v2HHSNVheuow8WMTVqoaalyzk+SewucegRLbjpPJytIxNG1kauM" &
+                "sTli9Ca1gDEYIJxiOJKA99RQZ4KomzSGsMyjqxPnPZRty71nCxlL8DB+8u6Ye56Ef4j9ZMV2KvlSP76RqIoABUBIWwky7fBAo0Yt" &
+                "snait/xw2i6VQACIPWtKY/4V0aZckkkN5FzHO+UGSg8g8WV+blMVtFxNxCkRah7v+Fk4w5hS5Fmsasf/oxCbGsA+3yr1oJJCsips" &
+                "PEdpRn+jDpjO0UmnUIhKvlrkTIMjozBo+MWQoJiVbFUSkjeuHWFTFZRoMCK7JtiN2ZNCS0W1/tGpYannMPmz9mHOMs26rtTlvPrc" &
+                "UkXKlLG+rflz1v0Ol7+EM9OdIxLjI7Wm+ff1dez7ytjCMt5BS3LPa3FW8cNAgBL1NHaCHkDJfZAV5PQglorKfEYPhSC6CQXTtdFl" &
+                "C6BeHjuAddQVqAvEalSX5eJ00W9aak+mhkGu5MPTC5VnVsH1/KVaIxDQCMZpGD8CWNyX5kz79UwedZmueifVAp1RpUPc16Sv3jnH" &
+                "GflgJUAzQwdnaeLUF8ZLt8rwYyhQY2QXFOOycofdSuBlBDPZvdJIMSUwIwYJKoZIhvcNAQkVMRYEFPHLz3nfEVtv75Or6eMetCV2" &
+                "cP4NMDEwITAJBgUrDgMCGgUABBRZpfy33MnqCfPP3w+tJNmASHl52wQIUjwqjdq+kEgCAggA"
+
+        <Fact>
+        Public Sub ImportedCertificateIsSavedAndListed()
+            Dim file As String = Path.Combine(m_Folder, "signer.pfx")
+            IO.File.WriteAllBytes(file, Convert.FromBase64String(Pfx))
+            Dim import = Open(Of frm_OpenDialog)()
+            Field(Of TextBox)(import, "txt_Path").Text = file
+            Field(Of TextBox)(import, "txt_Pwd").Text = "secret"
+            Field(Of Button)(import, "btn_OK").PerformClick()
+            Assert.Equal({"Certificate imported successfully"}, m_Messages.ToArray())
+            Dim list As New frm_CertList
+            m_UnderTest.Add(list)
+            list.SendOption()
+            list.Show()
+            Dim rows = WaitForItems(Field(Of ListView)(list, "list_pfx"))
+            list.Close()
+            Assert.Equal("Acme Private Limited", rows(0).SubItems(1).Text)
+            Assert.Equal(Date.Today.AddDays(3650).ToShortDateString(), rows(0).SubItems(3).Text)
+        End Sub
     End Class
 End Namespace
