@@ -256,5 +256,31 @@ Namespace Utilities
             Assert.Equal("Acme Private Limited", rows(0).SubItems(1).Text)
             Assert.Equal(Date.Today.AddDays(3650).ToShortDateString(), rows(0).SubItems(3).Text)
         End Sub
+
+        <Fact>
+        Public Sub PrintAdt1WritesTheFormFromTheShippedTemplate()
+            ' The launcher reads the template and writes beside the running exe.
+            Dim exe As String = Application.StartupPath
+            Directory.CreateDirectory(Path.Combine(exe, "PDFData"))
+            Directory.CreateDirectory(Path.Combine(exe, "Output"))
+            IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PDFData", "ADT-1_25092017.pdf"), Path.Combine(exe, "PDFData", "ADT-1_25092017.pdf"), True)
+            Try
+                Launch(New MdiMain, "Prt_ADT1_Click")
+                Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(exe, "Output", "ADT-1.pdf"))
+                Assert.Equal(1, reader.NumberOfPages)
+                reader.Close()
+            Finally
+                Directory.Delete(Path.Combine(exe, "PDFData"), True)
+                Directory.Delete(Path.Combine(exe, "Output"), True)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub ReportViewersFindTheirPdfs()
+            For Each name As String In {"BorangE.pdf", "21A7C.Pdf", "22B7C.Pdf", "Report03.pdf", "179687.Pdf", "8As7C.Pdf", "Report06.pdf", "10A7C.Pdf",
+                                        "11B7C.Pdf", "49A7C.Pdf", "Report10.pdf", "Report11.pdf", "Report12.pdf", "Report13.pdf", "Report14.pdf"}
+                Assert.True(IO.File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output", "Reports", name)), name)
+            Next
+        End Sub
     End Class
 End Namespace
