@@ -265,7 +265,7 @@ Partial Public Class MdiMain
         frmResult = MessageBox.Show("Do you want to close current software and update software", "Alert", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         If frmResult = Windows.Forms.DialogResult.Yes Then
             Dim ProcessID As New Process()
-            ProcessID.StartInfo.FileName = Application.StartupPath + "\MCALU.exe"
+            ProcessID.StartInfo.FileName = IO.Path.Combine(Application.StartupPath, "MCALU.exe")
             ProcessID.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
             ProcessID.Start()
             End
