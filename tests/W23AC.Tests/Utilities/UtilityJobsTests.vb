@@ -282,5 +282,15 @@ Namespace Utilities
                 Assert.True(IO.File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output", "Reports", name)), name)
             Next
         End Sub
+
+        <Fact>
+        Public Sub WordPrintoutIsTurnedIntoPdfThroughTheWordStandIn()
+            Dim doc As String = Path.Combine(m_Folder, "Resolution.rtf"), pdf As String = Path.Combine(m_Folder, "Resolution.pdf")
+            IO.File.WriteAllText(doc, "{\rtf1\ansi Board resolution of Acme Private Limited\par}")
+            WebUtilCs.PdfConverter.ConvertWordToPdf(doc, pdf)
+            Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
+            Assert.Contains("(Board resolution of Acme Private Limited)", Text.Encoding.ASCII.GetString(reader.GetPageContent(1)))
+            reader.Close()
+        End Sub
     End Class
 End Namespace
