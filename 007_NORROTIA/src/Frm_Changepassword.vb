@@ -28,9 +28,9 @@ Public Class Frm_Changepassword
             dTable = objBLL.GetUser()
             If Not dTable Is Nothing Then
                 For Each row In dTable.Tables(0).Rows
-                    txt_UserName.Text = EncriptDecript.Decrypt(row(0).ToString)
-                    Me.strPass = EncriptDecript.Decrypt(row(1).ToString)
-                    Me.strAdminPassword = EncriptDecript.Decrypt(row(2).ToString)
+                    txt_UserName.Text = EncriptDecript.Decrypt(row("UserID").ToString)
+                    Me.strPass = EncriptDecript.Decrypt(row("Pwd").ToString)
+                    Me.strAdminPassword = EncriptDecript.Decrypt(row("Admin_Pwd").ToString)
                 Next
             End If
         Catch ex As Exception

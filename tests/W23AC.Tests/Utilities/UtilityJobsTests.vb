@@ -108,6 +108,15 @@ Namespace Utilities
             Launch(main, "mnu_AdminSettings_Click")
             Assert.Equal({"Frm_Changepassword", "Frm_Changepassword", "Frm_UnisTime"}, m_Dialogs.ToArray())
             Assert.Empty(m_Messages)
+            ' Option 1's screen changes the admin password of the user.
+            Dim change = Open(Of Frm_Changepassword)()
+            Field(Of CheckBox)(change, "chk_admin").Checked = True
+            Field(Of TextBox)(change, "txt_oldAdmin_pass").Text = "adm1"
+            Field(Of TextBox)(change, "txt_newAdmin_pass").Text = "adm2"
+            Field(Of TextBox)(change, "txt_confAdmin_pass").Text = "adm2"
+            Field(Of Button)(change, "Btn_save").PerformClick()
+            change.Close()
+            Assert.Equal({"Password changed sucessfully."}, m_Messages.ToArray())
         End Sub
 
         <Fact>
