@@ -503,7 +503,7 @@ Public Class StorePFX
             If objConnection.Open = True Then
                 objcmd = New OleDbCommand()
                 objcmd.CommandType = CommandType.Text
-                Mappingtable.Add("Time_Days")
+                Mappingtable.Add("Uninstall_time.Time_Days")
                 Fieldtable.Add("Uninstall_time")
                 Dset = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If

@@ -34,7 +34,7 @@ Public Class Frm_UnisTime
                 Select Case True
 
                     Case Else
-                        Me.txt_time.Text = dsToken.Tables(0).Rows(0).Item("Time")
+                        Me.txt_time.Text = dsToken.Tables(0).Rows(0).Item("Time_Days")
 
                 End Select
             End If

@@ -117,6 +117,14 @@ Namespace Utilities
             Field(Of Button)(change, "Btn_save").PerformClick()
             change.Close()
             Assert.Equal({"Password changed sucessfully."}, m_Messages.ToArray())
+            ' Option 3's screen keeps the uninstall time and shows it again.
+            Dim time = Open(Of Frm_UnisTime)()
+            Field(Of TextBox)(time, "txt_time").Text = "5000"
+            Field(Of Button)(time, "Btn_ok").PerformClick()
+            time = Open(Of Frm_UnisTime)()
+            Assert.Equal("5000", Field(Of TextBox)(time, "txt_time").Text)
+            time.Close()
+            Assert.Equal(5000, New W23ACBLL.Token_BLL().GetUninstallTime())
         End Sub
 
         <Fact>
