@@ -13,7 +13,7 @@ Imports WebControlCS
 Public Class frm_restoredataBase
 
     ''' <summary>
-    ''' File picker created fresh by LoadFile each time it runs; it offers zip and wxp files and
+    ''' File picker created fresh by LoadFile each time it runs; it offers the server's .cda backups, zip and wxp files and
     ''' starts in the user's Documents folder.
     ''' </summary>
     Private VhFileDialog As OpenFileDialog
@@ -440,7 +440,7 @@ Public Class frm_restoredataBase
     Private Sub LoadFile()
         VhFileDialog = New OpenFileDialog()
         VhFileDialog.Title = "Select Import File"
-        VhFileDialog.Filter = "Zip File (*.zip)|*.zip| wxp files (*.wxp)|*.wxp"
+        VhFileDialog.Filter = "Backup Files (*.cda)|*.cda|Zip File (*.zip)|*.zip| wxp files (*.wxp)|*.wxp"
         VhFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         If VhFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.txt_path.Text = VhFileDialog.FileName
