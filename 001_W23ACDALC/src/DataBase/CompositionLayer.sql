@@ -5154,3 +5154,13 @@ CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
 -- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
 -- names and the issue date as the period's InvoiceDate.
 CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];
+-- Utilities
+-- The company register the repair pass walks: one row per company with its id.
+CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];
+-- The certificate list (frm_CertList): one row per imported certificate; dates as ticks.
+CREATE VIEW [pfxinfo] AS SELECT CertInfo.SerialNo AS CinID, CertInfo.Name AS [Company Name],
+  CAST(CertInfo.ValidFrom * 864000000000 + 599264352000000000 AS INTEGER) AS INSLDATE,
+  CAST(CertInfo.ValidTo * 864000000000 + 599264352000000000 AS INTEGER) AS EXPDATE,
+  CertInfo.IssuerName AS CERTDEPT, CertInfo.CertPwd AS DESCR, CertData.Id AS [Certificate Name],
+  '' AS Description, CertData.Id AS FIRMID, CertData.Id AS CERTID, 0 AS VALIDITYHOURS, CertInfo.Id AS CERTENTITYID
+  FROM CertData INNER JOIN CertInfo ON CertInfo.CertID = CertData.Id;
