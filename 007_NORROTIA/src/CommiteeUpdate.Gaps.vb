@@ -11,13 +11,19 @@ Partial Class CommiteeUpdate
         Public Const COMMITEEMASTER_ID As String = "ID"
     End Class
     Friend CommiteeUpdateNodeName As Object
-    Friend MDIparent1 As Object
+    ' The main window the committee master opens in.
+    Friend ReadOnly Property MDIparent1 As MdiMain
+        Get
+            Return AOC4MdiMainForm
+        End Get
+    End Property
     Friend DeleteCommitee As Object
     Friend DeleteCommiteeSuccess As Object
     Friend DeleteFailMessage As Object
     Friend NotInheritable Class RegistrationCommn
-        Public Shared Function GetChamberID(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The chamber the committees are kept for: the company worked on.
+        Public Shared Function GetChamberID() As Integer
+            Return CLSCompny.c_CompId
         End Function
     End Class
     Friend CommiteesTreeNodeName As Object

@@ -31,7 +31,7 @@ Public Class CommiteeUpdate
     ''' </summary>
     Private Sub LoadCommiteeList()
         comb = New Commitee_BLL
-        ds = comb.GetRecord1(PublicVariables.CurrentFY, chamberID, loginException)
+        ds = comb.GetRecord1(chamberID, PublicVariables.CurrentFY, loginException)
         comb = Nothing
         listCommiteeMaster.Items.Clear()
         If ds IsNot Nothing Then

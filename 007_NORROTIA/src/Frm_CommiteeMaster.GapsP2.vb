@@ -19,7 +19,8 @@ Partial Public Class Frm_CommiteeMaster
             Return Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
         End Get
     End Property
-    Private Const COMM_TABLE As String = ""
+    ' The member table Commitee_BLL.GetRecord1 returns.
+    Private Const COMM_TABLE As String = "CommiteeMember"
     ' A database value as text, or the default for a null.
     Private Function AssignToStr(ByVal value As Object, ByVal defaultValue As String) As String
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

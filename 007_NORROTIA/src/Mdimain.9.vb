@@ -380,12 +380,12 @@ Partial Public Class MdiMain
     Public Sub OpenCommiteemas()
         Dim _result As DataSet
         Dim objBll As New Commitee_BLL
-        _result = objBll.GetRecordNew(DeploydetailsClass.Financial_year, DeploydetailsClass.EntityNumber)
+        _result = objBll.GetRecordNew(DeploydetailsClass.EntityNumber, DeploydetailsClass.Financial_year)
 
         If _result IsNot Nothing Then
-            If _result.Tables("Table") IsNot Nothing Then
-                ' At least one row in the table named Table counts as existing data.
-                If _result.Tables("Table").Rows.Count > 0 Then
+            If _result.Tables("tblMeeting") IsNot Nothing Then
+                ' At least one committee meeting row counts as existing data.
+                If _result.Tables("tblMeeting").Rows.Count > 0 Then
                     ' A new update form is created on every call, with no MdiParent and no reuse
                     ' check, so repeated clicks can open several copies.
                     Dim FormCommitee As New CommiteeUpdate
@@ -430,12 +430,12 @@ Partial Public Class MdiMain
     Public Sub OpenBoardMeetingMaster()
         Dim _result As DataSet
         Dim objBll As New BoardMaster_BLL
-        _result = objBll.GetRecordNew(DeploydetailsClass.Financial_year, DeploydetailsClass.EntityNumber)
+        _result = objBll.GetRecordNew(DeploydetailsClass.EntityNumber, DeploydetailsClass.Financial_year)
 
         ' Unlike OpenCommiteemas, the result itself is not checked for Nothing before its Tables
         ' collection is read.
-        If _result.Tables("Table") IsNot Nothing Then
-            If _result.Tables("Table").Rows.Count > 0 Then
+        If _result.Tables("BoardMaster") IsNot Nothing Then
+            If _result.Tables("BoardMaster").Rows.Count > 0 Then
                 'MGT 7 NEW LOGIC
                 Dim FormBoardMeeting As New frm_MGT7_NewOrUpdate
                 FormBoardMeeting.Sendoption("CommiteemasMenu")
@@ -448,7 +448,7 @@ Partial Public Class MdiMain
                 boardmeetingfrm.Show()
             End If
         Else
-            ' A missing Table gets the same blank form as an empty one.
+            ' A missing table gets the same blank form as an empty one.
             boardmeetingfrm = New Frm_BoaeMeeting
             boardmeetingfrm.Sendoption("CommiteemasMenu", 0)
             boardmeetingfrm.MdiParent = AOC4MdiMainForm

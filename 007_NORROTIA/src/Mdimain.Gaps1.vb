@@ -3,8 +3,17 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class Mdimain
     Friend NotInheritable Class DeploydetailsClass
-        Public Shared EntityNumber As Object
-        Public Shared Financial_year As Object
+        ' The company worked on and the financial year chosen.
+        Public Shared ReadOnly Property EntityNumber As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
+        Public Shared ReadOnly Property Financial_year As Integer
+            Get
+                Return Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
+            End Get
+        End Property
         Public Shared AppName As Object
         Public Shared Migracheck As Object
         Public Shared UnitTestFlag As Object

@@ -375,7 +375,7 @@ Partial Public Class uc_MdiMain
     Private Sub MembersCommiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MembersCommiteToolStripMenuItem.Click
         Dim ds As DataSet
         Dim obj As New W23ACBLL.Commitee_BLL
-        ds = obj.GetRecordNew(MiV.Var.BalanceYear, MiV.Var.CompanyTypeDefECA4)
+        ds = obj.GetRecordNew(CLSCompny.c_CompId, Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear)
         If Not ds Is Nothing Then
             If Not ds.Tables(MiV.Tbl.Commitee) Is Nothing Then
                 If ds.Tables(MiV.Tbl.Commitee).Rows.Count > 0 Then
@@ -426,7 +426,7 @@ Partial Public Class uc_MdiMain
     Public Sub OpenBoardMeetingMaster()
         Dim ds1 As DataSet
         Dim obj As New W23ACBLL.BoardMaster_BLL
-        ds1 = obj.GetRecordNew(MiV.Var.BalanceYear, MiV.Var.CompanyTypeDefECA4)
+        ds1 = obj.GetRecordNew(CLSCompny.c_CompId, Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear)
         If ds1.Tables(MiV.Tbl.BoardMeeting) IsNot Nothing Then
             If ds1.Tables(MiV.Tbl.BoardMeeting).Rows.Count > 0 Then
                 ' The choice form is shown without an MDI parent and is passed Tbl.Commitee, not

@@ -76,8 +76,9 @@ End Class
 ' The names uc_MdiMain reads through MiV, also as NORROTIA.MiV: values the code hides, plain stand-ins holding "".
 Friend NotInheritable Class MiV
     Friend NotInheritable Class Tbl
-        Friend Const [BoardMeeting] As String = ""
-        Friend Const [Commitee] As String = ""
+        ' The tables Commitee_BLL and BoardMaster_BLL's GetRecordNew return.
+        Friend Const [BoardMeeting] As String = "BoardMaster"
+        Friend Const [Commitee] As String = "tblMeeting"
         Friend Const [Form2] As String = ""
         Friend Const [Form8] As String = ""
     End Class

@@ -55,5 +55,21 @@ Namespace Meetings
             Assert.Throws(Of NullReferenceException)(Sub() item.PerformClick())
             Assert.Throws(Of NullReferenceException)(Sub() item.PerformClick())
         End Sub
+
+        ' The committee launcher asks for the company's committee meetings of the year chosen; with none
+        ' it opens a blank committee master in the main window. (Saving one stops at the committee
+        ' entities' hidden table names.)
+        <Fact>
+        Public Sub CommitteeLauncherOpensABlankMasterInTheMainWindowWhenThereAreNone()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            main.OpenCommiteemas()
+            Application.DoEvents()
+            Dim master = main.MdiChildren.OfType(Of Frm_CommiteeMaster)().Single()
+            m_UnderTest.Add(master)
+            Assert.Same(main, master.MdiParent)
+            Assert.Equal("SAVE", Field(Of Button)(master, "btnSave").Text)
+        End Sub
     End Class
 End Namespace
