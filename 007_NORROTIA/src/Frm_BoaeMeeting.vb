@@ -129,6 +129,8 @@ Public Class Frm_BoaeMeeting
         ' ObjSave before saving.
         Ds_Commit = obj_Commit.GetRecord1(GlobVar.giUserid, mintMode, Exc)
         obj_Commit = Nothing
+        ' The company's directors, listed in the attendance grid (DirectorMast).
+        If Ds_Commit IsNot Nothing Then Ds_Commit.Merge(New W23ACBLL.DirectorMaster().GetDirectorList(GlobVar.giUserid))
 
         obj_DesignationBll = New W23ACBLL.DesignationMaster
         Ds_Desig = obj_DesignationBll.GetDesigList
@@ -196,16 +198,16 @@ Public Class Frm_BoaeMeeting
         Dim drdir As DataRow
 
         If Ds_Commit IsNot Nothing Then
-            If Ds_Commit.Tables("DirectorMaster") IsNot Nothing Then
-                If Ds_Commit.Tables("DirectorMaster").Rows.Count > 0 Then
+            If Ds_Commit.Tables("DirectorMast") IsNot Nothing Then
+                If Ds_Commit.Tables("DirectorMast").Rows.Count > 0 Then
 
                     'Add Data in The grid
 
-                    For Each drdir In Ds_Commit.Tables("DirectorMaster").Rows
+                    For Each drdir In Ds_Commit.Tables("DirectorMast").Rows
                         gdv_BalSheet.Rows.Add()
-                        gdv_BalSheet.Rows(mIntI).Cells(0).Value = ModGlobal.GetFullName(CType(ModGlobal.CheckNull(drdir("DirectorFirstName"), "String"), String), CType(ModGlobal.CheckNull(drdir("DirectorMiddleName"), "String"), String), CType(ModGlobal.CheckNull(drdir("DirectorLastName"), "String"), String))
+                        gdv_BalSheet.Rows(mIntI).Cells(0).Value = ModGlobal.GetFullName(CType(ModGlobal.CheckNull(drdir("FName"), "String"), String), CType(ModGlobal.CheckNull(drdir("MName"), "String"), String), CType(ModGlobal.CheckNull(drdir("LName"), "String"), String))
                         ' An unknown designation id leaves the designation cell empty.
-                        gdv_BalSheet.Rows(mIntI).Cells(1).Value = GetDesig(CType(ModGlobal.CheckNull(drdir("DesignationMasterId"), "Integer"), Integer))
+                        gdv_BalSheet.Rows(mIntI).Cells(1).Value = GetDesig(CType(ModGlobal.CheckNull(drdir("DesignationID"), "Integer"), Integer))
                         gdv_BalSheet.Rows(mIntI).Cells(4).Value = ModGlobal.CheckNull(drdir("Id"), "Integer")
                         mIntI = mIntI + 1
                     Next
@@ -226,8 +228,8 @@ Public Class Frm_BoaeMeeting
         strtitle = ""
 
         If Ds_Desig IsNot Nothing Then
-            If Ds_Desig.Tables("DesignationMaster") IsNot Nothing Then
-                dr = Ds_Desig.Tables("DesignationMaster").Select("Id = " & intType)
+            If Ds_Desig.Tables("DesignationMas") IsNot Nothing Then
+                dr = Ds_Desig.Tables("DesignationMas").Select("Id = " & intType)
                 If dr.Length > 0 Then
                     strtitle = CType(ModGlobal.CheckNull(dr(0)("Designation"), "String"), String)
                 End If
@@ -291,14 +293,14 @@ Public Class Frm_BoaeMeeting
     ''' </summary>
     Private Sub AddDirector(ByVal intDirId As Integer, ByRef intRow As Short)
         If Ds_Commit IsNot Nothing Then
-            If Ds_Commit.Tables("DirectorMaster") IsNot Nothing Then
-                If Ds_Commit.Tables("DirectorMaster").Rows.Count > 0 Then
+            If Ds_Commit.Tables("DirectorMast") IsNot Nothing Then
+                If Ds_Commit.Tables("DirectorMast").Rows.Count > 0 Then
                     Dim dr As DataRow
 
-                    For Each dr In Ds_Commit.Tables("DirectorMaster").Select("Id =" & intDirId)
+                    For Each dr In Ds_Commit.Tables("DirectorMast").Select("Id =" & intDirId)
                         gdv_BalSheet.Rows.Add()
-                        gdv_BalSheet.Rows(intRow).Cells(0).Value = ModGlobal.GetFullName(CType(ModGlobal.CheckNull(dr("DirectorFirstName"), "String"), String), CType(ModGlobal.CheckNull(dr("DirectorMiddleName"), "String"), String), CType(ModGlobal.CheckNull(dr("DirectorLastName"), "String"), String))
-                        gdv_BalSheet.Rows(intRow).Cells(1).Value = GetDesig(CType(ModGlobal.CheckNull(dr("DesignationMasterId"), "Integer"), Integer))
+                        gdv_BalSheet.Rows(intRow).Cells(0).Value = ModGlobal.GetFullName(CType(ModGlobal.CheckNull(dr("FName"), "String"), String), CType(ModGlobal.CheckNull(dr("MName"), "String"), String), CType(ModGlobal.CheckNull(dr("LName"), "String"), String))
+                        gdv_BalSheet.Rows(intRow).Cells(1).Value = GetDesig(CType(ModGlobal.CheckNull(dr("DesignationID"), "Integer"), Integer))
                         gdv_BalSheet.Rows(intRow).Cells(4).Value = ModGlobal.CheckNull(dr("Id"), "Integer")
                         intRow += 1
                     Next

@@ -71,5 +71,21 @@ Namespace Meetings
             Assert.Same(main, master.MdiParent)
             Assert.Equal("SAVE", Field(Of Button)(master, "btnSave").Text)
         End Sub
+
+        ' The board-meeting screen lists the company's directors for attendance. (Saving stops at the
+        ' board-meeting entities' hidden table names.)
+        <Fact>
+        Public Sub BoardMeetingScreenListsTheCompanysDirectors()
+            Exec("INSERT INTO DirectorMast (FName, MName, LName) VALUES ('Asha', '', 'Rao')")
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            main.OpenBoardMeetingMaster()
+            Dim f = main.MdiChildren.OfType(Of Frm_BoaeMeeting)().Single()
+            m_UnderTest.Add(f)
+            Dim grid = Field(Of DataGridView)(f, "gdv_BalSheet")
+            Run(f, "LoadFormData")
+            Assert.Equal({"Asha Rao"}, grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value).Replace("  ", " ")))
+        End Sub
     End Class
 End Namespace
