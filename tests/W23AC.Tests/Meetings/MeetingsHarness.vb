@@ -44,6 +44,8 @@ Namespace Meetings
             For Each f As Form In m_UnderTest
                 If Not f.IsDisposed Then f.Dispose()
             Next
+            If m_UnderTest.Contains(NORROTIA.formCollection.frmWrdAutomation) Then NORROTIA.formCollection.frmWrdAutomation = Nothing
+            If m_UnderTest.Contains(gg_MdiMain) Then gg_MdiMain = Nothing
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
