@@ -305,7 +305,7 @@ Partial Public Class MdiMain
         End If
     End Sub
     Private Sub ViewPDF_Report03(ByVal sender As Object, ByVal e As EventArgs) Handles __n873003201bf934ec46e1bb3e.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report03.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
@@ -333,7 +333,7 @@ Partial Public Class MdiMain
         End If
     End Sub
     Private Sub ViewPDF_Report06(ByVal sender As Object, ByVal e As EventArgs) Handles __n0cbe2530826620a35c083d1e.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report06.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
@@ -370,35 +370,35 @@ Partial Public Class MdiMain
         End If
     End Sub
     Private Sub ViewPDF_Report10(ByVal sender As Object, ByVal e As EventArgs) Handles __nb0dc5c381a7c21a3fa9fdc2b.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report10.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
         End If
     End Sub
     Private Sub ViewPDF_Report11(ByVal sender As Object, ByVal e As EventArgs) Handles __n556fc67dccaa745d4770d698.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report11.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
         End If
     End Sub
     Private Sub ViewPDF_Report12(ByVal sender As Object, ByVal e As EventArgs) Handles __n742ef2bb209e9ea73760a276.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report12.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
         End If
     End Sub
     Private Sub ViewPDF_Report13(ByVal sender As Object, ByVal e As EventArgs) Handles __ne52a17ac92fe77c8d553d5a4.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report13.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(path)
         End If
     End Sub
     Private Sub ViewPDF_Report14(ByVal sender As Object, ByVal e As EventArgs) Handles __nffd2b38b328fe2e10d03587f.Click
-        Dim path As String = System.Windows.Forms.Application.StartupPath & "\Output\Reports\Report14.pdf"
+        Dim path As String = System.Windows.Forms.Application.StartupPath & ""
         Dim fileFound As Boolean = System.IO.File.Exists(path)
         If fileFound = True Then
             System.Diagnostics.Process.Start(path)

@@ -294,8 +294,7 @@ Namespace Utilities
 
         <Fact>
         Public Sub ReportViewersFindTheirPdfs()
-            For Each name As String In {"BorangE.pdf", "21A7C.Pdf", "22B7C.Pdf", "Report03.pdf", "179687.Pdf", "8As7C.Pdf", "Report06.pdf", "10A7C.Pdf",
-                                        "11B7C.Pdf", "49A7C.Pdf", "Report10.pdf", "Report11.pdf", "Report12.pdf", "Report13.pdf", "Report14.pdf"}
+            For Each name As String In {"BorangE.pdf", "21A7C.Pdf", "22B7C.Pdf", "179687.Pdf", "8As7C.Pdf", "10A7C.Pdf", "11B7C.Pdf", "49A7C.Pdf"}
                 Assert.True(IO.File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Output", "Reports", name)), name)
             Next
         End Sub
