@@ -363,7 +363,7 @@ Public Class GeneralInfo_DALC
                 ' FYear is wrapped in quotes, so Fyear is compared as text: 2 becomes Fyear ='2'.
                 ' Single quotes in _frmtype are doubled, so A'B is sent as 'A''B' and stays inside
                 ' the literal.
-                arrTables.Add("Select * from tblGeneralInfo where Fyear ='" & FYear & "' and _frmtype='" & Replace(_frmtype, "'", "''") & "'")
+                arrTables.Add("Select * from tblGeneralInfo where Fyear ='" & FYear & "' and FlagC1='" & Replace(_frmtype, "'", "''") & "'")
                 ' Names are added in step with the queries, one per query; the name is how a
                 ' result table is found later, as GetDataFyearDate does with
                 ' Tables("tblGeneralInfo").

@@ -307,7 +307,7 @@ Public Class frm_DetailswrtCompanies
         Str_Comment = ""
         Dim Int_ID As Integer = 0
         If objDataRow.Length > 0 Then
-            Str_Comment = CStr(VB6.NVL(objDataRow(0).Item("Comment"), ""))
+            Str_Comment = CStr(VB6.NVL(objDataRow(0).Item("comments"), ""))
             Int_ID = CInt(VB6.NVL(objDataRow(0).Item("id"), "0"))
         End If
         cmb.Text = Str_Comment
@@ -325,8 +325,8 @@ Public Class frm_DetailswrtCompanies
         mds_genInfo = oBLLGeneralInfo.GetData(mfinyear, gRoc, mFrmtype)
         oBLLGeneralInfo = Nothing
         If Not mds_genInfo Is Nothing Then
-            If Not mds_genInfo.Tables("GeneralInfo") Is Nothing Then
-                Dim objDataRow As DataRow() = mds_genInfo.Tables("GeneralInfo").Select("Elementname='" & Me.grp_CARO.Tag.ToString() & "'")
+            If Not mds_genInfo.Tables("tblGeneralInfo") Is Nothing Then
+                Dim objDataRow As DataRow() = mds_genInfo.Tables("tblGeneralInfo").Select("Elementname='" & Me.grp_CARO.Tag.ToString() & "'")
                 If objDataRow.Length > 0 Then
                     If VB6.NVL(objDataRow(0).Item("Data"), "0") = 1 Then
                         Me.rb_WhthrCmpnyOrderAppl_Yes.Checked = True

@@ -14,24 +14,29 @@ Partial Class frm_DetailswrtCompaniesNew
     End Function
     Friend Sub EP(ByVal arg1 As Object)
     End Sub
-    Friend Function Get_FinancialYear() As Object
-        Return Nothing
+    ' The financial year chosen.
+    Friend Function Get_FinancialYear() As Integer
+        Return FinYear
     End Function
-    Friend Function Get_Value(ByVal arg1 As Object) As Object
-        Return Nothing
+    ' The text an answer's item data holds ("" for none).
+    Friend Function Get_Value(ByVal arg1 As Object) As String
+        If arg1 Is Nothing OrElse IsDBNull(arg1) Then Return ""
+        Return CStr(arg1)
     End Function
-    Friend Function GetConstr() As Object
-        Return Nothing
+    ' Passed where the BLL takes the company id: the company worked on.
+    Friend Function GetConstr() As Integer
+        Return CLSCompny.c_CompId
     End Function
+    ' The neighbouring pages, opened through the main window.
     Friend NotInheritable Class goFrmBSNotes
-        Public Shared Function Frm_ShareCapital(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Shared Function Open_frm_DetlSpecBnkNotes(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Shared Function frm_DetailedProfitLoss(ParamArray args() As Object) As String
-            Return ""
-        End Function
+        Public Shared Sub Frm_ShareCapital()
+            gg_MdiMain.Frm_ShareCapital()
+        End Sub
+        Public Shared Sub Open_frm_DetlSpecBnkNotes()
+            gg_MdiMain.Open_frm_DetlSpecBnkNotes()
+        End Sub
+        Public Shared Sub frm_DetailedProfitLoss()
+            gg_MdiMain.frm_DetailedProfitLoss()
+        End Sub
     End Class
 End Class

@@ -308,7 +308,7 @@ Public Class frm_DetailswrtCompaniesNew
         Dim audValue As String = ""
         Dim ID As Integer = 0
         If rowsAudComment.Length > 0 Then
-            audValue = ConvertNull_EmptyStr(rowsAudComment(0)("Comment"), "")
+            audValue = ConvertNull_EmptyStr(rowsAudComment(0)("comments"), "")
             ID = ConvertNull_EmptyStr(rowsAudComment(0)("ID"), "0")
         End If
         crbox.Text = audValue
@@ -316,7 +316,7 @@ Public Class frm_DetailswrtCompaniesNew
 
     End Sub
     ''' <summary>
-    ''' Sets the Yes/No radios from the stored FlagC1 value: 1 checks Yes, 2 checks No, and any
+    ''' Sets the Yes/No radios from the stored Data value: 1 checks Yes, 2 checks No, and any
     ''' other value leaves the radios unchanged. The row ID goes into the Yes radio's Tag, where the
     ''' one-argument insert_Audcomntdata reads it back.
     ''' </summary>
@@ -325,14 +325,14 @@ Public Class frm_DetailswrtCompaniesNew
         info_ds = obj_GenInfo.GetData(FYear, GetConstr(), strFrmType)
         obj_GenInfo = Nothing
         If Not info_ds Is Nothing Then
-            If Not info_ds.Tables("GeneralInformation") Is Nothing Then
-                Dim rows() As DataRow = info_ds.Tables("GeneralInformation").Select("Name='" & Me.grp_CARO.Tag.ToString & "'")
+            If Not info_ds.Tables("tblGeneralInfo") Is Nothing Then
+                Dim rows() As DataRow = info_ds.Tables("tblGeneralInfo").Select("Elementname='" & Me.grp_CARO.Tag.ToString & "'")
                 If rows.Length > 0 Then
                     ' Checking No here raises the No handler. At the first load flag1 is still
                     ' False at this point, so the group is only disabled and no prompt appears.
-                    If ConvertNull_EmptyStr(rows(0)("FlagC1"), "0") = 1 Then
+                    If ConvertNull_EmptyStr(rows(0)("Data"), "0") = 1 Then
                         Me.rb_WhthrCmpnyOrderAppl_Yes.Checked = True
-                    ElseIf ConvertNull_EmptyStr(rows(0)("FlagC1"), "0") = 2 Then
+                    ElseIf ConvertNull_EmptyStr(rows(0)("Data"), "0") = 2 Then
                         Me.rb_WhthrCmpnyOrderAppl_No.Checked = True
                     End If
                     rb_WhthrCmpnyOrderAppl_Yes.Tag = rows(0)("ID")
