@@ -118,6 +118,7 @@ Public Class forgnexchanearnexpdetail_DALC
                 Dim boolCommit As Boolean
 
                 boolCommit = objConClass.Commit
+                blnIsEmployeeExist = boolCommit
             Else
                 Dim boolRollBack As Boolean
 
@@ -144,7 +145,8 @@ Public Class forgnexchanearnexpdetail_DALC
             If objcon.Open Then
                 objcmd = New OleDbCommand
                 alstOLEDBQueries.Add("select * from tbl_forgn_exchange where Fyear=" & CInt(FYear) & " and FrmType='" & FrmType.Trim.Replace("'", "''") & "'")
-                alstOLEDBQueries_ColNames.Add("tbl_forgn_exchange")
+                ' The detailed profit and loss screen reads the rows as table Forgnexchanearnexpdetail.
+                alstOLEDBQueries_ColNames.Add("Forgnexchanearnexpdetail")
 
                 objcmd.CommandType = CommandType.Text
                 objDS = objcon.GetDataSet(objcmd, alstOLEDBQueries, alstOLEDBQueries_ColNames)

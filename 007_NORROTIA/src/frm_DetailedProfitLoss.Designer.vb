@@ -501,6 +501,9 @@ Partial Class frm_DetailedProfitLoss
         Me.Controls.Add(Me.lbl_forgnXchnGL_p)
         Me.lbl_forgnXchnGL_q = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_forgnXchnGL_q)
+        ' Each row label's Tag names its row's record (forgnXchnGL_a to forgnXchnGL_q).
+        Dim rowLabels As System.Windows.Forms.Label() = {Me.lbl_forgnXchnGL_a, Me.lbl_forgnXchnGL_b, Me.lbl_forgnXchnGL_c, Me.lbl_forgnXchnGL_d, Me.lbl_forgnXchnGL_e, Me.lbl_forgnXchnGL_f, Me.lbl_forgnXchnGL_g, Me.lbl_forgnXchnGL_h, Me.lbl_forgnXchnGL_i, Me.lbl_forgnXchnGL_j, Me.lbl_forgnXchnGL_k, Me.lbl_forgnXchnGL_l, Me.lbl_forgnXchnGL_m, Me.lbl_forgnXchnGL_n, Me.lbl_forgnXchnGL_o, Me.lbl_forgnXchnGL_p, Me.lbl_forgnXchnGL_q}
+        For i As Integer = 0 To rowLabels.Length - 1 : rowLabels(i).Tag = "forgnXchnGL_" & ChrW(AscW("a"c) + i) : Next
         Me.TextBox29 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox29)
         Me.ResumeLayout(False)

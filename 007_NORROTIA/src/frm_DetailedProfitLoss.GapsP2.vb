@@ -26,6 +26,6 @@ Partial Public Class frm_DetailedProfitLoss
     Friend WithEvents txt_forgnXchnGL_prevse_year_q As New TextBox
     Friend WithEvents txt_forgnXchnGL_currnt_year_q As New TextBox
     Private NotInheritable Class factMsg
-        Friend Const [SAVE_MSG] As String = ""
+        Friend Const [SAVE_MSG] As String = "Record saved successfully."
     End Class
 End Class

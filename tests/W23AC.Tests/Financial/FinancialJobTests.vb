@@ -83,8 +83,28 @@ Namespace Financial
 
         ' Clicks a button as the user does, also on a screen inside a main window the test does not show.
         Private Shared Sub Click(ByVal form As Control, ByVal name As String)
-            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Field(Of Button)(form, name), {EventArgs.Empty})
+            Press(Field(Of Button)(form, name))
+        End Sub
+
+        Private Shared Sub Press(ByVal button As Button)
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
             Settle(800)
+        End Sub
+
+        ' A control of a designer that gives its controls no names, by its field.
+        Private Shared Function Member(Of T)(ByVal form As Form, ByVal name As String) As T
+            Const any = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            Dim p = form.GetType().GetProperty(name, any)
+            If p IsNot Nothing Then Return CType(p.GetValue(form), T)
+            Return CType(If(form.GetType().GetField(name, any), form.GetType().GetField("_" & name, any)).GetValue(form), T)
+        End Function
+
+        ' Answers every clause of a details screen with its first answer.
+        Private Shared Sub AnswerAll(ByVal form As Control)
+            For Each c In form.Controls.Cast(Of Control)()
+                If TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = 1
+                AnswerAll(c)
+            Next
         End Sub
 
         ' The rows a query gives, read through the data layer's own connection class.
@@ -220,6 +240,62 @@ Namespace Financial
             Open(again)
             sheet = again.Controls.Find("AxSpreadsheet1", True)(0)
             Assert.Equal("7", CStr(sheet.ActiveSheet.Range("E34").Value))
+        End Sub
+
+        <Fact>
+        Public Sub DetailsWrtCompaniesSaveOnceAndShowAgain()
+            ' M5:689 passes csGenerateXml.
+            Dim frm As New frm_DetailswrtCompanies
+            frm.SendOption("AOC-4")
+            Open(frm)
+            AnswerAll(frm)
+            Click(frm, "btn_save")
+            Click(frm, "btn_save")
+            Assert.Equal(15, Rows("SELECT * FROM AuditorComment WHERE Fyear = 2023 AND frmtype = 'AOC-4'").Count)
+            Assert.Equal(1, Rows("SELECT * FROM tblGeneralInfo").Count)
+
+            Dim again As New frm_DetailswrtCompanies
+            again.SendOption("AOC-4")
+            Open(again)
+            Assert.Equal("Yes", Field(Of ComboBox)(again, "txt_Fixed_Assets").Text)
+            Assert.True(Field(Of RadioButton)(again, "rb_WhthrCmpnyOrderAppl_Yes").Checked)
+        End Sub
+
+        <Fact>
+        Public Sub DetailsWrtCompaniesNewSaveForTheYearShowAgainAndGoOn()
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim frm As New frm_DetailswrtCompaniesNew
+            frm.SendOption("Equity Capital")
+            Open(frm)
+            AnswerAll(frm)
+            Click(frm, "btn_save")
+            Click(frm, "btn_save")
+            Assert.Equal(9, Rows("SELECT * FROM AuditorComment WHERE Fyear = 2023 AND frmtype = 'Equity Capital'").Count)
+
+            Dim again As New frm_DetailswrtCompaniesNew
+            again.SendOption("Equity Capital")
+            Open(again)
+            Assert.Equal("Yes", Field(Of ComboBox)(again, "txt_Fixed_Assets").Text)
+            Click(again, "btn_next")
+            Assert.Contains(gg_MdiMain.MdiChildren, Function(f) TypeOf f Is frm_DetailedProfitLoss)
+        End Sub
+
+        <Fact>
+        Public Sub DetailedProfitAndLossSavesEachRowOnceAndShowsItAgain()
+            ' The form type M9:294 passes (M5:730's csEnabledA).
+            Dim frm As New frm_DetailedProfitLoss
+            frm.sendoption("Telecom Business Details")
+            Open(frm)
+            Member(Of TextBox)(frm, "txt_forgnXchnGL_currnt_year_a").Text = "2500"
+            Press(Member(Of Button)(frm, "btn_save"))
+            Press(Member(Of Button)(frm, "btn_save"))
+            Assert.Equal(17, Rows("SELECT * FROM tbl_forgn_exchange WHERE Fyear = 2023").Count)
+
+            Dim again As New frm_DetailedProfitLoss
+            again.sendoption("Telecom Business Details")
+            Open(again)
+            Assert.Equal(2500.0, CDbl(Member(Of TextBox)(again, "txt_forgnXchnGL_currnt_year_a").Text))
         End Sub
     End Class
 End Namespace
