@@ -78,8 +78,12 @@ Public Class DesignationsMaster : Implements IDisposable
                 ' Single quotes are doubled so the name stays one Access string literal; for
                 ' example, Chief's becomes 'Chief''s'. Unlike CheckDplctdesig, the name is not
                 ' trimmed and soft-deleted rows are not excluded.
-                whereTableList.Add(" where Designation = '" & Replace(Desig, "'", "''") & "'")
-                ColumnList.Add("")
+                ' The designation screen reads the highest code (M_Designation) and the rows of this
+                ' name (M_DeleteDesig).
+                whereTableList.Add("SELECT Nz(Max(Val(DesignationCode)),0) AS Designation_Code FROM " & DatabaseSetup.TranMasTable)
+                ColumnList.Add("M_Designation")
+                whereTableList.Add("SELECT * FROM " & DatabaseSetup.TranMasTable & " where Designation = '" & Replace(Desig, "'", "''") & "'")
+                ColumnList.Add("M_DeleteDesig")
                 ObjCmd.CommandType = CommandType.Text
                 OutdataSet = objcon.GetDataSet(ObjCmd, whereTableList, ColumnList)
 
@@ -195,10 +199,10 @@ Public Class DesignationsMaster : Implements IDisposable
         Catch ex As Exception
 
         Finally
-            ' The commit decision reads Message rather than status, and status keeps its False
-            ' default on every path in this method.
+            ' The commit decision reads Message; a committed insert reports True.
             If ex.Message = "Success" Then
                 objcon.Commit()
+                status = True
             Else
                 objcon.RollBack()
                 status = False
@@ -231,6 +235,9 @@ Public Class DesignationsMaster : Implements IDisposable
                 ColumnList.Add(DatabaseSetup.TranMasTable)
                 ' Leaves out soft-deleted rows (IsActive 'D'). Rows whose IsActive is Null are
                 ' also left out, because a comparison with Null is never true in SQL.
+                ' The designation screen's list (M_Designation, a view of the designations).
+                whereTableList.Add("*")
+                ColumnList.Add("M_Designation")
                 whereTableList.Add(" where IsActive <> 'D'")
                 ColumnList.Add("")
                 ObjCmd.CommandType = CommandType.Text
@@ -334,6 +341,7 @@ Public Class DesignationsMaster : Implements IDisposable
         Finally
             If ex.Message = "Success" Then
                 objcon.Commit()
+                status = True
             Else
                 objcon.RollBack()
                 status = False

@@ -5127,3 +5127,5 @@ CREATE TABLE [YearMaster] (
 -- CompanyPeople
 -- The companies under the names the company list reads (frm_CompMasterList).
 CREATE VIEW [CompanyMain] AS SELECT id AS Id, id AS CompanyId, CompanyName, DisplayName AS UniqueName, NULL AS GroupId FROM comaster;
+-- The designations under the names the designation master lists (Frm_Designationmas).
+CREATE VIEW [M_Designation] AS SELECT Id AS ID, Designation, DesignationCode AS [Designation Code], IsActive FROM DesignationMas WHERE IFNULL(IsActive, '') <> 'D';

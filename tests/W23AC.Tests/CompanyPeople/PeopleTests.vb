@@ -40,5 +40,20 @@ Namespace CompanyPeople
             Open(frm)
             Assert.True(frm.Visible)
         End Sub
+
+        <Fact>
+        Public Sub DesignationsSavedAreNumberedListedAndNotTakenTwice()
+            Dim frm As New Frm_Designationmas
+            Open(frm)
+            For Each name As String In {"Director", "Managing Director", "director"}
+                If name = "director" Then Assert.Equal(2, Field(Of ListView)(frm, "lst_designation").Items.Count)
+                Field(Of Control)(frm, "txt_Desiname").Text = name
+                Field(Of Button)(frm, "btn_add").PerformClick()
+                Application.DoEvents()
+            Next
+            Dim rows = Query("select Designation, DesignationCode from DesignationMas").Rows.Cast(Of DataRow)()
+            Assert.Equal({"Director|1", "Managing Director|2"}, rows.Select(Function(r) r(0) & "|" & r(1)))
+            Assert.Contains(Shown, Function(s) s.Contains("already exists"))
+        End Sub
     End Class
 End Namespace
