@@ -42,6 +42,8 @@ Public Class CertificateMaster_DALC
 #End Region
 
 #Region "Private methods and Veriables"
+    ' The table of the CertificateMaster entity (its name begins with a digit, so it is bracketed).
+    Private Const CertificateTable As String = "[20D_CertificateMaster]"
     Dim web_Exception As BrasatiaException.BrasatiaException
 #End Region
 
@@ -65,37 +67,37 @@ Public Class CertificateMaster_DALC
                 For Each _CertificateMaster In alist_Certificate
                     If _CertificateMaster.ID = 0 Then
                         Cmd = New System.Data.OleDb.OleDbCommand
-                        If DatabaseSetup.GetInsertQuery(_CertificateMaster, Cmd, DatabaseSetup.DBCertificate) Then
+                        If DatabaseSetup.GetInsertQuery(_CertificateMaster, Cmd, CertificateTable) Then
                             If Con.ExecuteNonQuery(Cmd) > 0 Then
                                 web_Exception.Message = "Success"
                             Else
-                                web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCertificate
+                                web_Exception.Message = "Error in inserting Data in " & CertificateTable
                             End If
                         Else
-                            web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCertificate
+                            web_Exception.Message = "Error in inserting Data in " & CertificateTable
                             Exit For
                         End If
                     Else
                         Cmd = New System.Data.OleDb.OleDbCommand
-                        If DatabaseSetup.GetUpdateQuery(_CertificateMaster, Cmd, DatabaseSetup.DBCertificate) Then
+                        If DatabaseSetup.GetUpdateQuery(_CertificateMaster, Cmd, CertificateTable) Then
                             If Con.ExecuteNonQuery(Cmd) > 0 Then
                                 web_Exception.Message = "Success"
                             Else
-                                web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCertificate
+                                web_Exception.Message = "Error in inserting Data in " & CertificateTable
                                 Exit For
                             End If
                         End If
                     End If
                     ' An insert that changed no rows only sets the message, so this check is what
                     ' ends the loop for it.
-                    If web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCertificate Then
+                    If web_Exception.Message = "Error in inserting Data in " & CertificateTable Then
                         Exit For
                     End If
                 Next
             End If
             End If
         Catch ex As Exception
-            web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCertificate
+            web_Exception.Message = "Error in inserting Data in " & CertificateTable
         Finally
             ' Only the exact text "Success" commits; any other message, including one left by the
             ' caller, rolls back.
@@ -126,7 +128,7 @@ Public Class CertificateMaster_DALC
                 ' The first list gets "*" and the second the certificate table name; GetDetail
                 ' fills the same two lists with an Id filter instead.
                 TableNames.Add("*")
-                ColumnNames.Add(DatabaseSetup.DBCertificate)
+                ColumnNames.Add(CertificateTable)
                 Cmd.CommandType = Data.CommandType.StoredProcedure
                 Ds = Con.GetDataSet(Cmd, TableNames, ColumnNames)
             End If
@@ -159,7 +161,7 @@ Public Class CertificateMaster_DALC
                 Cmd.CommandType = Data.CommandType.Text
                 ' OLE DB binds the ? by position, so the parameter's name does not matter; the
                 ' integer Id is concatenated.
-                Cmd.CommandText = "Select count(*) from " & DatabaseSetup.DBCertificate & " where DisplayName=? AND Id <>" & Id
+                Cmd.CommandText = "Select count(*) from " & CertificateTable & " where DisplayName=? AND Id <>" & Id
                 Cmd.Parameters.AddWithValue("@DisplayName", DisplayName.Trim)
 
                 If CInt(Con.ExecuteScalar(Cmd)) > 0 Then
@@ -190,7 +192,7 @@ Public Class CertificateMaster_DALC
                 ' E.g. _CertificateId 12 gives "Id=12"; errors are swallowed and an empty DataSet
                 ' comes back.
                 TableNames.Add("Id=" & _CertificateId)
-                ColumnNames.Add(DatabaseSetup.DBCertificate)
+                ColumnNames.Add(CertificateTable)
                 Cmd.CommandType = Data.CommandType.StoredProcedure
                 Ds = Con.GetDataSet(Cmd, TableNames, ColumnNames)
             End If
@@ -223,7 +225,7 @@ Public Class CertificateMaster_DALC
 
                     Cmd.CommandType = CommandType.Text
 
-                    strsql = "DELETE FROM " & DatabaseSetup.DBCertificate & " WHERE Id = " & id
+                    strsql = "DELETE FROM " & CertificateTable & " WHERE Id = " & id
 
                     Cmd.CommandText = strsql
                     If Con.ExecuteNonQuery(Cmd) > 0 Then

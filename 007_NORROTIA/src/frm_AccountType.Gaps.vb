@@ -2,19 +2,19 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_AccountType
-    Friend Const CERTIFICATE_ACCOUNTANT_TYPE As String = ""
+    Friend Const CERTIFICATE_ACCOUNTANT_TYPE As String = "AccountType"
     Friend CERTIFICATE_ASS As Object
-    Friend Const CERTIFICATE_ASS_FW As String = ""
+    Friend Const CERTIFICATE_ASS_FW As String = "Whthr_Ass_Fw"
     Friend CERTIFICATE_CA As Object
     Friend CERTIFICATE_COA As Object
     Friend CERTIFICATE_CS As Object
     Friend CERTIFICATE_CSJ As Object
-    Friend Const CERTIFICATE_DISPLAY_NAME As String = ""
-    Friend Const CERTIFICATE_FLAGC1 As String = ""
-    Friend Const CERTIFICATE_FORM_NAME As String = ""
+    Friend Const CERTIFICATE_DISPLAY_NAME As String = "DisplayName"
+    Friend Const CERTIFICATE_FLAGC1 As String = "FlagC1"
+    Friend Const CERTIFICATE_FORM_NAME As String = "FormName"
     Friend CERTIFICATE_FW As Object
-    Friend CERTIFICATE_ID As Object
-    Friend Const CERTIFICATE_MEMBER_NO As String = ""
+    Friend Const CERTIFICATE_ID As String = "ID"
+    Friend Const CERTIFICATE_MEMBER_NO As String = "Membrshp_Num"
     Friend NotInheritable Class ConstValue
         Public Const Delete As String = ""
         Public Const Undelete As String = ""
@@ -51,6 +51,7 @@ Partial Class frm_AccountType
             Return M_APP_NAME
         End Get
     End Property
-    Friend Const TABLE_DESIGNATION As String = "DESIGNATION"
+    ' The table and columns Certificate_Master_BLL.GetData and GetDetail return (the CertificateMaster entity's).
+    Friend Const TABLE_DESIGNATION As String = "[20D_CertificateMaster]"
     Friend WatchCertificateVideoName As Object
 End Class

@@ -5129,3 +5129,18 @@ CREATE TABLE [YearMaster] (
 CREATE VIEW [CompanyMain] AS SELECT id AS Id, id AS CompanyId, CompanyName, DisplayName AS UniqueName, NULL AS GroupId FROM comaster;
 -- The designations under the names the designation master lists (Frm_Designationmas).
 CREATE VIEW [M_Designation] AS SELECT Id AS ID, Designation, DesignationCode AS [Designation Code], IsActive FROM DesignationMas WHERE IFNULL(IsActive, '') <> 'D';
+-- The accountants' certificates (frm_AccountType, CertificateMaster entity).
+CREATE TABLE [20D_CertificateMaster] (
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [FormName] TEXT COLLATE NOCASE,
+  [DisplayName] TEXT COLLATE NOCASE,
+  [AccountType] TEXT COLLATE NOCASE,
+  [Whthr_Ass_Fw] TEXT COLLATE NOCASE,
+  [Membrshp_Num] TEXT COLLATE NOCASE,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE
+);

@@ -55,5 +55,19 @@ Namespace CompanyPeople
             Assert.Equal({"Director|1", "Managing Director|2"}, rows.Select(Function(r) r(0) & "|" & r(1)))
             Assert.Contains(Shown, Function(s) s.Contains("already exists"))
         End Sub
+
+        <Fact>
+        Public Sub AccountantSavedAtAccountTypeIsStoredAndListed()
+            Dim frm As New frm_AccountType
+            frm.SendOption()
+            Open(frm)
+            Field(Of Control)(frm, "txt_formName").Text = "Rao & Co"
+            Field(Of Control)(frm, "txt_DisplayName").Text = "Rao"
+            Field(Of Control)(frm, "txt_Membrship").Text = "A12345"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal("Rao|A12345", String.Join("|", Query("select DisplayName, Membrshp_Num from [20D_CertificateMaster]").Rows(0).ItemArray))
+            Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
+            Assert.Equal("A12345", item.SubItems(2).Text)
+        End Sub
     End Class
 End Namespace
