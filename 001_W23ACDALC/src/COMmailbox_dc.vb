@@ -63,14 +63,14 @@ Public Class ComDetailMaster
             If CONVO23ACDB.Open = True Then
                 com = New OleDbCommand
                 ' The first pair asks for every column of tblCompanyMaster.
-                query.Add("*")
-                tbl.Add("tblCompanyMaster")
-                ' The address pair takes all tblAddress columns plus CompanyMasterId from
-                ' tblCompanyCorpOffAdd.
-                query.Add("tblAddress.*,tblCompanyCorpOffAdd.CompanyMasterId")
-                tbl.Add("tblAddress")
-                query.Add("")
-                tbl.Add("tblCompanyRegOffAdd")
+                ' Under the names CompanyMaster.GetCompanydata merges: the company's details and its
+                ' corporate and registered office addresses, each with CompanyMasterId.
+                query.Add("SELECT * FROM tblCompanyMaster")
+                tbl.Add("CompanyMaster")
+                query.Add("SELECT tblAddress.*, tblCompanyCorpOffAdd.CompanyMasterId FROM tblAddress INNER JOIN tblCompanyCorpOffAdd ON tblCompanyCorpOffAdd.AddressID = tblAddress.Id")
+                tbl.Add("viewCorpOffAdd")
+                query.Add("SELECT tblAddress.*, tblCompanyRegOffAdd.CompanyMasterId FROM tblAddress INNER JOIN tblCompanyRegOffAdd ON tblCompanyRegOffAdd.AddressID = tblAddress.Id")
+                tbl.Add("viewRegOffAdd")
                 com.CommandType = CommandType.Text
                 ds_Query = CONVO23ACDB.GetDataSet(com, query, tbl)
             End If
@@ -276,9 +276,8 @@ Public Class ComDetailMaster
                             If DatabaseSetup.GetUpdateQuery(Regadd, com, "tblAddress") Then
                                 If conn.ExecuteNonQuery(com) > 0 Then
                                     com = New OleDbCommand()
-                                    ' The corporate address is read from index 5 here, while
-                                    ' Insert reads it from index 3.
-                                    corpadd = alist_Company(5)
+                                    ' The corporate address is item 3, as Insert reads it.
+                                    corpadd = alist_Company(3)
                                     If DatabaseSetup.GetUpdateQuery(corpadd, com, "tblAddress") Then
                                         If conn.ExecuteNonQuery(com) > 0 Then
                                             ' The commit value is set here, once the corporate

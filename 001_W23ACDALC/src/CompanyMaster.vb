@@ -524,7 +524,8 @@ Public Class CompanyMaster
                                 If objConnect.ExecuteNonQuery(sCmd) > 0 Then
                                     Dim objCompDetailMaster As ComDetailMaster
                                     objCompDetailMaster = New ComDetailMaster(objCompany.ID)
-                                    If objCompDetailMaster.Update(alist_Company, objException) Then
+                                    ' The details from item 3 on, as Insert hands them; False means done.
+                                    If Not objCompDetailMaster.Update(alist_Company.GetRange(3, alist_Company.Count - 3), objException) Then
                                         objException.Message = DatabaseSetup.MESSAGE_SUCCESS
                                     Else
                                         objException.Message = DatabaseSetup.MESSAGE_FAILED
@@ -579,10 +580,11 @@ Public Class CompanyMaster
             If objConnect.Open Then
                 sCmd = New OleDbCommand()
                 'Company
-                alist_Tables.Add(ComapnyMaster_Table & " where " & DBTabelCOl._Company_Id & " = " & CompId)
+                ' A company's row is its id; its logins are linked through the assessee table.
+                alist_Tables.Add(ComapnyMaster_Table & " where id = " & CompId)
                 alist_TableNames.Add(ComapnyMaster_Table)
                 'Login
-                alist_Tables.Add(Login_Table & " where " & DBTabelCOl._Company_Id & " = " & CompId & " order by " & DBTabelCOl._Login_DateCreated & " DESC")
+                alist_Tables.Add(Login_Table & " where id IN (SELECT LoginID FROM " & Login_Assessee_Table & " WHERE AssesseeID = " & CompId & ") order by " & DBTabelCOl._Login_DateCreated & " DESC")
                 alist_TableNames.Add(Login_Table)
 
                 sCmd.CommandType = CommandType.Text

@@ -32,7 +32,7 @@ Partial Public Class Frm_CompanyMas
     ''' method after each section is filled, and then hands everything to Update. The form is reset
     ''' and reloaded only when Update returns True.
     ''' </summary>
-    Private Sub SaveRecord() Handles txt_CompanyNameB.TextChanged
+    Private Sub SaveRecord()
         Ex = BrasatiaException.BrasatiaException.getNewObject
         ' A new business object on each save means no Data_ values carry over from an earlier
         ' save.
@@ -260,7 +260,7 @@ Partial Public Class Frm_CompanyMas
         txt_corppin.Enabled = True
         txt_corpemailid.Enabled = True
     End Sub
-    Private Sub call_checkSameasAbove() Handles txt_Password.TextChanged
+    Private Sub call_checkSameasAbove()
         Txt_corp_tpr_add1.Enabled = False
         txt_corpcity.Enabled = False
         cmb_corpostate.Enabled = False
@@ -321,7 +321,7 @@ Partial Public Class Frm_CompanyMas
     ''' combos to -1 also fires their SelectedIndexChanged handlers, which empty the dependent state
     ''' and district lists.
     ''' </summary>
-    Private Sub ClearAllCompMasStep1() Handles txt_regadd2.TextChanged
+    Private Sub ClearAllCompMasStep1()
 
 
         TextBox4.Text = ""
@@ -418,7 +418,7 @@ Partial Public Class Frm_CompanyMas
     ''' object, which fillcontrols1 then uses to fill the controls. The object is released
     ''' afterwards, and SaveRecord creates its own each time.
     ''' </summary>
-    Private Sub getview() Handles Txt_reg_city.TextChanged
+    Private Sub getview()
 
         CompanyClsobj = New W23ACBLL.CompanyMaster
         dt_companycommon = CompanyClsobj.GetCompanydata(M_CompanyId)

@@ -62,7 +62,10 @@ Partial Class Frm_CompanyMas
             Return CStr(If(args(0), "")).IndexOfAny(New Char() {"<"c, ">"c, "&"c}) < 0
         End Function
     End Class
+    ' The update path of Save: SaveRecord, which closes the wait screen Save showed.
     Private Sub Edit_Data()
+        frm = fn
+        SaveRecord()
     End Sub
     Private Sub FillState(ByVal p1 As Object)
     End Sub
@@ -87,7 +90,7 @@ Partial Class Frm_CompanyMas
     End Function
     Private IntPool As Object
     Private M_AppName As Object
-    Private M_CompanyId As Object
+    Private M_CompanyId As Integer
     Friend NotInheritable Class MessageConstants
         Public Const Save_Confirmation As String = "Company saved. Do you want to create another company?"
     End Class
@@ -132,7 +135,40 @@ Partial Class Frm_CompanyMas
     Private c_right As Object
     Private clscontrol As Object
     Private cmbPartnerState As New WebControl.WebCombo
+    ' Fills the update fields and the row ids SaveRecord writes back from the company's stored
+    ' list entry (comaster) and login (Login) in dt_companycommon.
     Private Sub fillcontrols1()
+        If dt_companycommon Is Nothing Then Exit Sub
+        Dim co As DataTable = dt_companycommon.Tables("comaster")
+        If co IsNot Nothing AndAlso co.Rows.Count > 0 Then
+            id1 = CInt(co.Rows(0)("id"))
+            txt_CompanyNameB.Text = CDA(co.Rows(0)("CompanyName")).ToString
+            txt_CompanyNameD.Text = CDA(co.Rows(0)("DisplayName")).ToString
+        End If
+        ' A user name and password are kept as stored.
+        txt_logname.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
+        txt_Password.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
+        Dim lg As DataTable = dt_companycommon.Tables("Login")
+        If lg IsNot Nothing AndAlso lg.Rows.Count > 0 Then
+            id2 = CInt(lg.Rows(0)("id"))
+            txt_logname.Text = CDA(lg.Rows(0)("LoginName")).ToString
+            txt_Password.Text = CDA(lg.Rows(0)("LoginPassword")).ToString
+        End If
+        ' The details row of the company (its Id follows the company's) and its office addresses.
+        Dim cm As DataTable = dt_companycommon.Tables("CompanyMaster")
+        If cm Is Nothing Then Exit Sub
+        For Each r As DataRow In cm.Select("Id = " & M_CompanyId)
+            id4 = CInt(r("Id"))
+            TextBox4.Text = CDA(r("CompanyCIN")).ToString
+        Next
+        For Each r As DataRow In dt_companycommon.Tables("viewRegOffAdd").Select("CompanyMasterId = " & id4)
+            id3 = CInt(r("Id"))
+            txt_regadd1.Text = CDA(r("Line1")).ToString
+        Next
+        For Each r As DataRow In dt_companycommon.Tables("viewCorpOffAdd").Select("CompanyMasterId = " & id4)
+            id5 = CInt(r("Id"))
+            Txt_corp_tpr_add1.Text = CDA(r("Line1")).ToString
+        Next
     End Sub
     Private lng_code As Object
     Private msg_title_validation As Object

@@ -24,6 +24,27 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub CompanyOpenedForUpdateShowsItsValuesAndSaveUpdatesIt()
+            For Each name As String In {"Acme Industries Private Limited", ""}
+                Dim frm As New Frm_CompanyMas
+                frm.SendOption(1, False)
+                Open(frm)
+                If name = "" Then
+                    Assert.Equal("Acme Industries Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
+                    Assert.Equal("admin|secret", Field(Of Control)(frm, "txt_logname").Text & "|" & Field(Of Control)(frm, "txt_Password").Text)
+                    Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(frm, "TextBox4").Text)
+                Else
+                    Assert.Equal("Acme Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
+                    Field(Of Control)(frm, "txt_CompanyNameB").Text = name
+                    Field(Of Control)(frm, "TextBox4").Text = "U12345MH2020PTC123456"
+                    Field(Of Button)(frm, "Button_Save").PerformClick()
+                End If
+                frm.Close()
+            Next
+            Assert.Equal(1, Query("select * from comaster").Rows.Count)
+        End Sub
+
+        <Fact>
         Public Sub FirstPasswordSettingIsSavedAndTheCompanyListShowsEveryCompany()
             AddCompany("Beta Private Limited")
             ' What MdiMain.CheckPasswordSettings does with no setting stored yet.
