@@ -117,7 +117,7 @@ Public Class AuditorComment_Dalc
             ' Message the caller passed in.
             If objWebException.Message = "DBOK" Then
                 objConnection.Commit()
-
+                ret = True
             Else
                 objConnection.RollBack()
                 ret = False
@@ -148,7 +148,7 @@ Public Class AuditorComment_Dalc
         Try
             If objConnection.Open Then
                 OleDbCmd = New OleDbCommand
-                alst_ParamSQL.Add("SELECT * FROM AuditorComment WHERE awas_year = " & FYear & " AND fm_type='" & Replace(FrmType, "'", "''") & "'")
+                alst_ParamSQL.Add("SELECT * FROM AuditorComment WHERE Fyear = " & FYear & " AND frmtype='" & Replace(FrmType, "'", "''") & "'")
                 alst_ParamTables.Add("AuditorComment")
                 ' The value 1 is CommandType.Text, so the SQL strings are run as plain text.
                 OleDbCmd.CommandType = 1
@@ -184,7 +184,7 @@ Public Class AuditorComment_Dalc
                 If objConnection.BeginTransaction() Then
                     OleDbCmd = New OleDbCommand
                     OleDbCmd.CommandType = 1
-                    OleDbCmd.CommandText = "DELETE * FROM AuditorComment WHERE fm_type='" & Replace(FrmType, "'", "''") & "'"
+                    OleDbCmd.CommandText = "DELETE * FROM AuditorComment WHERE frmtype='" & Replace(FrmType, "'", "''") & "'"
                     If objConnection.ExecuteNonQuery(OleDbCmd) > 0 Then
                         blnDeleted = True
                     Else

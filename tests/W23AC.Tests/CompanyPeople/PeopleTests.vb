@@ -69,5 +69,26 @@ Namespace CompanyPeople
             Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
             Assert.Equal("A12345", item.SubItems(2).Text)
         End Sub
+
+        <Fact>
+        Public Sub AuditorCommentsSavedComeBackAndASecondSaveUpdatesThem()
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            For Each text As String In {"", "Books kept properly", "Books kept properly; no qualification"}
+                Dim frm As New AudtComments
+                frm.SendOption()
+                Open(frm)
+                If text = "" Then
+                    Field(Of Button)(frm, "btn_Save").PerformClick()
+                    Assert.Contains(Shown, Function(s) s.Contains("enter the auditor's comments"))
+                    Continue For
+                End If
+                If text.Contains(";") Then Assert.Equal("Books kept properly", Field(Of TextBox)(frm, "txt_Comments").Text)
+                Field(Of TextBox)(frm, "txt_Comments").Text = text
+                Field(Of Button)(frm, "btn_Save").PerformClick()
+                Assert.Equal(text, Field(Of ListView)(frm, "lst_Comments").Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+                frm.Close()
+            Next
+            Assert.Equal(1, Query("select * from AuditorComment").Rows.Count)
+        End Sub
     End Class
 End Namespace
