@@ -286,6 +286,9 @@ Public Class DirectorMaster
 
                 i = arr_key.Add("SELECT * FROM DirectorMast")
                 i = arr_value.Add("DirectorMast")
+                ' The directors under the names the additional-details screen lists.
+                i = arr_key.Add("*")
+                i = arr_value.Add("Directorsdetail")
                 cmdSelect.CommandType = CommandType.Text
                 ' Loads every director into a single table named DirectorMast.
                 ds = objConnect.GetDataSet(cmdSelect, arr_key, arr_value)

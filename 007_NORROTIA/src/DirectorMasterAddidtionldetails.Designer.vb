@@ -77,7 +77,7 @@ Partial Class DirectorMasterAddidtionldetails
     Friend WithEvents lblStatusMessage As System.Windows.Forms.Label
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.KeyDown
+    Private Sub InitializeComponent()
         Dim CBalloonToolTip1 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim CBalloonToolTip2 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim CBalloonToolTip3 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()

@@ -46,7 +46,12 @@ Partial Class DirectorMasterAddidtionldetails
     Friend odv As Object
     Friend odu As Object
     Friend NotInheritable Class objsession
-        Public Shared CompanyUID As Object
+        ' The company whose directors are listed and completed: the company worked on.
+        Public Shared ReadOnly Property CompanyUID As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Public Shared MessageCaption As Object
     End Class
     Friend odt As Object
@@ -62,8 +67,9 @@ Partial Class DirectorMasterAddidtionldetails
     Friend NotInheritable Class clsGlobalVariables
         Public Shared L_strServerName As Object
     End Class
+    ' The ids the save writes are valid: a director is chosen.
     Friend Function Validvarid(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+        Return iMasterId > 0
     End Function
     Friend Sub FillStates(ParamArray args() As Object)
     End Sub

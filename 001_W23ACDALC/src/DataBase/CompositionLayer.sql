@@ -5144,3 +5144,5 @@ CREATE TABLE [20D_CertificateMaster] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE
 );
+-- The directors under the names the director additional-details screen lists.
+CREATE VIEW [Directorsdetail] AS SELECT ID AS Id, FName AS FirstName, MName AS Surname, LName AS LastName, '' AS ShortName, '' AS DabitorCreditor, 0 AS FlagForWebsite FROM DirectorMast;

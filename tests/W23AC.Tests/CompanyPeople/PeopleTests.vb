@@ -90,5 +90,21 @@ Namespace CompanyPeople
             Next
             Assert.Equal(1, Query("select * from AuditorComment").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub AdditionalDetailsOfAChosenDirectorAreSaved()
+            Query("insert into DirectorMast (FName, LName) values ('Ravi', 'Sharma')")
+            Dim frm As New DirectorMasterAddidtionldetails
+            frm.SendOption(0)
+            Open(frm)
+            Dim names = Member(Of ComboBox)(frm, "cmbDirectorName")
+            Assert.Equal(2, names.Items.Count)
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Contains(Shown, Function(s) s.Contains("First Select Director"))
+            names.SelectedIndex = 1
+            Member(Of Control)(frm, "txtBirthplace").Text = "Pune"
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Equal("Pune", CStr(Query("select BirthPlace from DirecorAddDetail").Rows(0)(0)))
+        End Sub
     End Class
 End Namespace
