@@ -1401,6 +1401,11 @@ Public Class FormINC_DALC
         Try
             If Connection.Open Then
                 ComObj = New OleDbCommand
+                ' The directors and their designations as the register of directors reads them.
+                i = ParamList.Add("*")
+                i = Tabld.Add("DirMaster")
+                i = ParamList.Add("*")
+                i = Tabld.Add("DirectorStatus")
 
                 i = ParamList.Add("Tbl_patiSubscriber")
                 i = Tabld.Add("Tbl_patiSubscriber")

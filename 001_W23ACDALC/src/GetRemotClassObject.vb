@@ -5705,6 +5705,9 @@ Public Class GetRemotClassObject
                 FormINC_DALC_adddir.Tables.Add(ds.Tables(tblDIR_Directormas).Copy)
                 FormINC_DALC_adddir.AcceptChanges()
             End If
+            For Each name As String In New String() {"DirMaster", "DirectorStatus"}
+                If ds.Tables(name) IsNot Nothing Then FormINC_DALC_adddir.Tables.Add(ds.Tables(name).Copy)
+            Next
         End If
         ds = Nothing
         objdirectorydetail1 = New DesignationsMaster

@@ -106,5 +106,16 @@ Namespace CompanyPeople
             Member(Of Button)(frm, "btnSave").PerformClick()
             Assert.Equal("Pune", CStr(Query("select BirthPlace from DirecorAddDetail").Rows(0)(0)))
         End Sub
+
+        <Fact>
+        Public Sub RegisterOfDirectorsListsTheStoredDirectors()
+            Query("insert into DirectorMast (FName, LName, DIN) values ('Ravi', 'Sharma', '01234567')")
+            Query("insert into DirectorMast (FName, LName) values ('Asha', 'Rao')")
+            Dim frm As New Frmregdir
+            frm.SendOption()
+            Open(frm)
+            Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
+            Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
+        End Sub
     End Class
 End Namespace
