@@ -427,9 +427,9 @@ Public Class formAOC4_DALC
                 If conObj.BeginTransaction() Then
                     Comm = New OleDbCommand
                     Comm.CommandType = CommandType.Text
-                    ' The year is concatenated as an integer, so _Fyear 12 gives "DELETE *
-                    ' FROM Form_AOC4 where AocFyear = 12".
-                    Comm.CommandText = "DELETE * FROM Form_AOC4 where AocFyear = " & _Fyear
+                    ' The year is concatenated as an integer and matched where the Form_AOC4 entity
+                    ' saves it (FYear): _Fyear 12 gives "DELETE * FROM Form_AOC4 where FYear = 12".
+                    Comm.CommandText = "DELETE * FROM Form_AOC4 where FYear = " & _Fyear
                     ' A year with no Form_AOC4 rows affects zero rows and sets "Error", so the
                     ' call ends in a rollback instead of a commit.
                     If conObj.ExecuteNonQuery(Comm) > 0 Then

@@ -82,15 +82,15 @@ Namespace CompanyPeople
 
         <Fact>
         Public Sub DeletingAYearRemovesTheCompanysDataOfThatYear()
-            Query("insert into Form_AOC4 (AocFyear) values ('2020')")
-            Query("insert into Form_AOC4 (AocFyear) values ('2021')")
+            Query("insert into Form_AOC4 (FYear) values (2020)")
+            Query("insert into Form_AOC4 (FYear) values (2021)")
             Dim frm As New frm_SelectdelFyear
             frm.SendOption()
             Open(frm)
             Dim cmb = Field(Of ComboBox)(frm, "cmb_fyear")
             cmb.SelectedIndex = cmb.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = "2020-2021")
             Field(Of Button)(frm, "btn_ok").PerformClick()
-            Assert.Equal({"2021"}, Query("select AocFyear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            Assert.Equal({"2021"}, Query("select FYear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
         End Sub
 
         <Fact>
