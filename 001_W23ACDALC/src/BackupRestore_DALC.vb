@@ -150,7 +150,7 @@ Imports BrasatiaException
 #End Region
 #Region "GetCompanyList"
     ''' <summary>
-    ''' Requests each company's id, display name and user number (read by the backup screen). Returns an empty DataSet when the connection fails to
+    ''' Requests each company not marked deleted with its id, display name and user number (read by the backup and delete screens). Returns an empty DataSet when the connection fails to
     ''' open or an exception is swallowed.
     ''' </summary>
     Public Function GetDataCompanyList() As DataSet
@@ -162,7 +162,7 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS comp_id, comaster.DisplayName AS display_name, 0 AS user_no, comaster.CompanyName AS [Company Name] FROM comaster")
+                Dim iIndex As Integer = alColName.Add("SELECT comaster.id AS comp_id, comaster.DisplayName AS display_name, 0 AS user_no, comaster.CompanyName AS [Company Name] FROM comaster WHERE comaster.Status <> 'True'")
                 Dim aIndex As Integer = alTable.Add("Company")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)
@@ -213,8 +213,8 @@ Imports BrasatiaException
 #End Region
 #Region "RestoreCompanyification"
     ''' <summary>
-    ''' Requests only the Company.Status column, the flag that DeleteComp and RestoreDeletedComp
-    ''' change.
+    ''' Requests each company (as the restore screen reads it, table companymaster) with restore 0
+    ''' when DeleteComp marked it deleted (Status) and 1 otherwise.
     ''' </summary>
     Public Function LoadRestorecompany() As DataSet
         Dim cmd As OleDbCommand
@@ -225,8 +225,8 @@ Imports BrasatiaException
         Try
             If constr.Open Then
                 cmd = New OleDbCommand
-                alColName.Add("Company.Status")
-                Dim aIndex As Integer = alTable.Add("Company")
+                alColName.Add("SELECT comaster.id AS F_C_U, comaster.DisplayName AS f_descriptio, comaster.CompanyName AS description, IIf(comaster.Status = 'True', 0, 1) AS restore FROM comaster")
+                Dim aIndex As Integer = alTable.Add("companymaster")
                 cmd.CommandType = CommandType.Text
                 dtTemp = constr.GetDataSet(cmd, alColName, alTable)
             End If
@@ -252,12 +252,15 @@ Imports BrasatiaException
             If constr.Open Then
                 cmd = New OleDbCommand
                 cmd = New OleDbCommand
-                cmd.CommandText = "update Company set Company.Status='" & "True" & "' where Company.ID=?"
-                ' OleDb binds ? placeholders by position, so the name "@ID" is not matched against
-                ' the text. Id is passed as a String value.
-                cmd.Parameters.AddWithValue("@ID", Id)
-                cmd.CommandType = CommandType.Text
-                i = constr.ExecuteNonQuery(cmd)
+                ' Id is "<Table1>a<!ATTL START!>b</Table1>": one company id each (the companies are in comaster).
+                i = 0
+                For Each one As String In Id.Replace("<Table1>", "").Replace("</Table1>", "").Split(New String() {"<!ATTL START!>"}, StringSplitOptions.None)
+                    cmd = New OleDbCommand
+                    cmd.CommandText = "update comaster set comaster.Status='" & "True" & "' where comaster.ID=?"
+                    cmd.Parameters.AddWithValue("@ID", one)
+                    cmd.CommandType = CommandType.Text
+                    i += constr.ExecuteNonQuery(cmd)
+                Next
             End If
         Catch ex As Exception
         Finally
@@ -282,10 +285,15 @@ Imports BrasatiaException
             If constr.Open Then
                 cmd = New OleDbCommand
                 cmd = New OleDbCommand
-                cmd.CommandText = "update Company set Company.Status='" & "False" & "' where Company.ID=?"
-                cmd.Parameters.AddWithValue("@ID", Id)
-                cmd.CommandType = CommandType.Text
-                i = constr.ExecuteNonQuery(cmd)
+                ' Id is the restore screen's query naming each company id as "like '%a%'".
+                i = 0
+                For Each one As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(Id, "like '%(.*?)%'")
+                    cmd = New OleDbCommand
+                    cmd.CommandText = "update comaster set comaster.Status='" & "False" & "' where comaster.ID=?"
+                    cmd.Parameters.AddWithValue("@ID", one.Groups(1).Value)
+                    cmd.CommandType = CommandType.Text
+                    i += constr.ExecuteNonQuery(cmd)
+                Next
             End If
         Catch ex As Exception
         Finally

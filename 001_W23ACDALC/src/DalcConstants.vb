@@ -318,7 +318,7 @@ Namespace W23ACIC
         Public Const Err_5 As String = "Restore failed"
     End Class
     Friend NotInheritable Class Constants
-        Public Const FAILURE As String = "Failed"
+        Public Const FAILURE As Integer = -1
         Public Const dbProvider As String = "Admin"
         Public Const Password As String = ""
     End Class

@@ -3,8 +3,9 @@
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class Frm_RestoreDeleteComp
     Friend NotInheritable Class objEve
+        ' The company rows hold their ids as saved (plain), so the text is given as it is.
         Public Shared Function DecryptQueryString(ParamArray args() As Object) As String
-            Return ""
+            Return Convert.ToString(args(0))
         End Function
         Public Shared Function SendOptions(ParamArray args() As Object) As String
             Return ""

@@ -650,7 +650,8 @@ CREATE TABLE [comaster] (
   [CompanyName] TEXT COLLATE NOCASE,
   [DisplayName] TEXT COLLATE NOCASE,
   [FlagN1] DOUBLE DEFAULT 0,
-  [Company_Id] INT DEFAULT 0
+  [Company_Id] INT DEFAULT 0,
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [CommiteeMember] (

@@ -18,6 +18,8 @@ Namespace CompanyPeople
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Protected ReadOnly UnderTest As New List(Of Form)
         Protected ReadOnly Shown As New List(Of String)
+        ' The button a message box is answered with (None: it is closed).
+        Protected Answer As DialogResult = DialogResult.None
 
         Protected Sub New()
             Folder = Path.Combine(Path.GetTempPath(), "CompanyPeople_" & Guid.NewGuid().ToString("N"))
@@ -59,7 +61,8 @@ Namespace CompanyPeople
                     ' Mono's message box draws its text (field msgbox_text) instead of holding it in a control.
                     Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     Shown.Add(f.Text & "|" & If(fi Is Nothing, "", CStr(fi.GetValue(f))))
-                    f.Close()
+                    Dim answerWith = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) Answer <> DialogResult.None AndAlso b.Text.Replace("&", "") = Answer.ToString())
+                    If answerWith IsNot Nothing Then answerWith.PerformClick() Else f.Close()
                 End If
             Next
         End Sub

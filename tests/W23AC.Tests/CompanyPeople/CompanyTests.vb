@@ -111,5 +111,42 @@ Namespace CompanyPeople
             Next
             Assert.Equal(2, Query("select * from tblGeneralInfo").Rows.Count)
         End Sub
+
+        Private Function ListAfterLoad(ByVal frm As Form, ByVal name As String) As ListView
+            Dim lvw = Member(Of ListView)(frm, name)
+            Dim until = Now.AddSeconds(10)
+            Do While lvw.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            Return lvw
+        End Function
+
+        <Fact>
+        Public Sub CompanyDeletedIsMarkedAndLeavesTheListAndRestoreUnmarksIt()
+            AddCompany("Beta Private Limited")
+            Answer = DialogResult.OK
+            Dim del As New Frm_DeleteComp
+            del.SendOption()
+            Open(del)
+            Dim lvw = ListAfterLoad(del, "lvw_list")
+            Assert.Equal({"Acme Private Limited|1|Acme Private Limited", "Beta Private Limited|2|Beta Private Limited"},
+                         lvw.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
+            lvw.Items(1).Checked = True
+            Member(Of Button)(del, "btn_DeleteComp").PerformClick()
+            Assert.Equal({"Acme Private Limited"}, lvw.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Assert.Equal({"2"}, Query("select id from comaster where Status = 'True'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+
+            Answer = DialogResult.Yes
+            Dim res As New Frm_RestoreDeleteComp
+            res.SendOption()
+            Open(res)
+            Dim deleted = ListAfterLoad(res, "list_vieewRestore")
+            Assert.Equal({"2"}, deleted.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Assert.Equal({"1"}, Member(Of ListView)(res, "lstview").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            deleted.Items(0).Checked = True
+            Member(Of Button)(res, "btn_DeleteComp").PerformClick()
+            Assert.Equal(0, deleted.Items.Count)
+            Assert.Equal(0, Query("select id from comaster where Status = 'True'").Rows.Count)
+        End Sub
     End Class
 End Namespace
