@@ -118,7 +118,6 @@ Public Class AuditorComment_Dalc
             If objWebException.Message = "DBOK" Then
                 objConnection.Commit()
                 ret = True
-
             Else
                 objConnection.RollBack()
                 ret = False

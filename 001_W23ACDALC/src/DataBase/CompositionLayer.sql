@@ -649,7 +649,8 @@ CREATE TABLE [comaster] (
   [CompanyName] TEXT COLLATE NOCASE,
   [DisplayName] TEXT COLLATE NOCASE,
   [FlagN1] DOUBLE DEFAULT 0,
-  [Company_Id] INT DEFAULT 0
+  [Company_Id] INT DEFAULT 0,
+  [Status] INT DEFAULT 0
 );
 
 CREATE TABLE [CommiteeMember] (
@@ -5154,6 +5155,28 @@ CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
 -- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
 -- names and the issue date as the period's InvoiceDate.
 CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];
+-- The designations under the names the designation master lists (Frm_Designationmas).
+CREATE VIEW [M_Designation] AS SELECT Id AS ID, Designation, DesignationCode AS [Designation Code], IsActive FROM DesignationMas WHERE IFNULL(IsActive, '') <> 'D';
+-- The accountants' certificates (frm_AccountType, CertificateMaster entity).
+CREATE TABLE [20D_CertificateMaster] (
+  [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [FormName] TEXT COLLATE NOCASE,
+  [DisplayName] TEXT COLLATE NOCASE,
+  [AccountType] TEXT COLLATE NOCASE,
+  [Whthr_Ass_Fw] TEXT COLLATE NOCASE,
+  [Membrshp_Num] TEXT COLLATE NOCASE,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE
+);
+-- The directors under the names the director additional-details screen lists.
+CREATE VIEW [Directorsdetail] AS SELECT ID AS Id, FName AS FirstName, MName AS Surname, LName AS LastName, '' AS ShortName, '' AS DabitorCreditor, 0 AS FlagForWebsite FROM DirectorMast;
+-- The directors and their designations under the names the register of directors reads (Frmregdir).
+CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstName, MName AS MiddleName, LName AS Lastname, DIN AS DIN_DPIN_PAN FROM DirectorMast;
+CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, 'Director') AS DirectorType FROM DirectorMast d LEFT JOIN DesignationMas g ON g.Id = d.DesignationID;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.
 CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];

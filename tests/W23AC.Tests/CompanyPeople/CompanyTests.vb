@@ -24,6 +24,27 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub CompanyOpenedForUpdateShowsItsValuesAndSaveUpdatesIt()
+            For Each name As String In {"Acme Industries Private Limited", ""}
+                Dim frm As New Frm_CompanyMas
+                frm.SendOption(1, False)
+                Open(frm)
+                If name = "" Then
+                    Assert.Equal("Acme Industries Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
+                    Assert.Equal("admin|secret", Field(Of Control)(frm, "txt_logname").Text & "|" & Field(Of Control)(frm, "txt_Password").Text)
+                    Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(frm, "TextBox4").Text)
+                Else
+                    Assert.Equal("Acme Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
+                    Field(Of Control)(frm, "txt_CompanyNameB").Text = name
+                    Field(Of Control)(frm, "TextBox4").Text = "U12345MH2020PTC123456"
+                    Field(Of Button)(frm, "Button_Save").PerformClick()
+                End If
+                frm.Close()
+            Next
+            Assert.Equal(1, Query("select * from comaster").Rows.Count)
+        End Sub
+
+        <Fact>
         Public Sub FirstPasswordSettingIsSavedAndTheCompanyListShowsEveryCompany()
             AddCompany("Beta Private Limited")
             ' What MdiMain.CheckPasswordSettings does with no setting stored yet.
@@ -61,15 +82,15 @@ Namespace CompanyPeople
 
         <Fact>
         Public Sub DeletingAYearRemovesTheCompanysDataOfThatYear()
-            Query("insert into Form_AOC4 (AocFyear) values ('2020')")
-            Query("insert into Form_AOC4 (AocFyear) values ('2021')")
+            Query("insert into Form_AOC4 (FYear) values (2020)")
+            Query("insert into Form_AOC4 (FYear) values (2021)")
             Dim frm As New frm_SelectdelFyear
             frm.SendOption()
             Open(frm)
             Dim cmb = Field(Of ComboBox)(frm, "cmb_fyear")
             cmb.SelectedIndex = cmb.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = "2020-2021")
             Field(Of Button)(frm, "btn_ok").PerformClick()
-            Assert.Equal({"2021"}, Query("select AocFyear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            Assert.Equal({"2021"}, Query("select FYear from Form_AOC4").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
         End Sub
 
         <Fact>
@@ -89,6 +110,43 @@ Namespace CompanyPeople
                 Assert.False(frm.Visible)
             Next
             Assert.Equal(2, Query("select * from tblGeneralInfo").Rows.Count)
+        End Sub
+
+        Private Function ListAfterLoad(ByVal frm As Form, ByVal name As String) As ListView
+            Dim lvw = Member(Of ListView)(frm, name)
+            Dim until = Now.AddSeconds(10)
+            Do While lvw.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            Return lvw
+        End Function
+
+        <Fact>
+        Public Sub CompanyDeletedIsMarkedAndLeavesTheListAndRestoreUnmarksIt()
+            AddCompany("Beta Private Limited")
+            Answer = DialogResult.OK
+            Dim del As New Frm_DeleteComp
+            del.SendOption()
+            Open(del)
+            Dim lvw = ListAfterLoad(del, "lvw_list")
+            Assert.Equal({"Acme Private Limited|1|Acme Private Limited", "Beta Private Limited|2|Beta Private Limited"},
+                         lvw.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))))
+            lvw.Items(1).Checked = True
+            Member(Of Button)(del, "btn_DeleteComp").PerformClick()
+            Assert.Equal({"Acme Private Limited"}, lvw.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Assert.Equal({"2"}, Query("select id from comaster where Status = 'True'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+
+            Answer = DialogResult.Yes
+            Dim res As New Frm_RestoreDeleteComp
+            res.SendOption()
+            Open(res)
+            Dim deleted = ListAfterLoad(res, "list_vieewRestore")
+            Assert.Equal({"2"}, deleted.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            Assert.Equal({"1"}, Member(Of ListView)(res, "lstview").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+            deleted.Items(0).Checked = True
+            Member(Of Button)(res, "btn_DeleteComp").PerformClick()
+            Assert.Equal(0, deleted.Items.Count)
+            Assert.Equal(0, Query("select id from comaster where Status = 'True'").Rows.Count)
         End Sub
     End Class
 End Namespace

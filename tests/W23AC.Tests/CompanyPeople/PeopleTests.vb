@@ -40,5 +40,82 @@ Namespace CompanyPeople
             Open(frm)
             Assert.True(frm.Visible)
         End Sub
+
+        <Fact>
+        Public Sub DesignationsSavedAreNumberedListedAndNotTakenTwice()
+            Dim frm As New Frm_Designationmas
+            Open(frm)
+            For Each name As String In {"Director", "Managing Director", "director"}
+                If name = "director" Then Assert.Equal(2, Field(Of ListView)(frm, "lst_designation").Items.Count)
+                Field(Of Control)(frm, "txt_Desiname").Text = name
+                Field(Of Button)(frm, "btn_add").PerformClick()
+                Application.DoEvents()
+            Next
+            Dim rows = Query("select Designation, DesignationCode from DesignationMas").Rows.Cast(Of DataRow)()
+            Assert.Equal({"Director|1", "Managing Director|2"}, rows.Select(Function(r) r(0) & "|" & r(1)))
+            Assert.Contains(Shown, Function(s) s.Contains("already exists"))
+        End Sub
+
+        <Fact>
+        Public Sub AccountantSavedAtAccountTypeIsStoredAndListed()
+            Dim frm As New frm_AccountType
+            frm.SendOption()
+            Open(frm)
+            Field(Of Control)(frm, "txt_formName").Text = "Rao & Co"
+            Field(Of Control)(frm, "txt_DisplayName").Text = "Rao"
+            Field(Of Control)(frm, "txt_Membrship").Text = "A12345"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal("Rao|A12345", String.Join("|", Query("select DisplayName, Membrshp_Num from [20D_CertificateMaster]").Rows(0).ItemArray))
+            Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
+            Assert.Equal("A12345", item.SubItems(2).Text)
+        End Sub
+
+        <Fact>
+        Public Sub AuditorCommentsSavedComeBackAndASecondSaveUpdatesThem()
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            For Each text As String In {"", "Books kept properly", "Books kept properly; no qualification"}
+                Dim frm As New AudtComments
+                frm.SendOption()
+                Open(frm)
+                If text = "" Then
+                    Field(Of Button)(frm, "btn_Save").PerformClick()
+                    Assert.Contains(Shown, Function(s) s.Contains("enter the auditor's comments"))
+                    Continue For
+                End If
+                If text.Contains(";") Then Assert.Equal("Books kept properly", Field(Of TextBox)(frm, "txt_Comments").Text)
+                Field(Of TextBox)(frm, "txt_Comments").Text = text
+                Field(Of Button)(frm, "btn_Save").PerformClick()
+                Assert.Equal(text, Field(Of ListView)(frm, "lst_Comments").Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+                frm.Close()
+            Next
+            Assert.Equal(1, Query("select * from AuditorComment").Rows.Count)
+        End Sub
+
+        <Fact>
+        Public Sub AdditionalDetailsOfAChosenDirectorAreSaved()
+            Query("insert into DirectorMast (FName, LName) values ('Ravi', 'Sharma')")
+            Dim frm As New DirectorMasterAddidtionldetails
+            frm.SendOption(0)
+            Open(frm)
+            Dim names = Member(Of ComboBox)(frm, "cmbDirectorName")
+            Assert.Equal(2, names.Items.Count)
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Contains(Shown, Function(s) s.Contains("First Select Director"))
+            names.SelectedIndex = 1
+            Member(Of Control)(frm, "txtBirthplace").Text = "Pune"
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Equal("Pune", CStr(Query("select BirthPlace from DirecorAddDetail").Rows(0)(0)))
+        End Sub
+
+        <Fact>
+        Public Sub RegisterOfDirectorsListsTheStoredDirectors()
+            Query("insert into DirectorMast (FName, LName, DIN) values ('Ravi', 'Sharma', '01234567')")
+            Query("insert into DirectorMast (FName, LName) values ('Asha', 'Rao')")
+            Dim frm As New Frmregdir
+            frm.SendOption()
+            Open(frm)
+            Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
+            Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
+        End Sub
     End Class
 End Namespace
