@@ -15,7 +15,12 @@ Partial Class cls_Generatexml_FormAOC4
         ' One tab per nesting level of the XML being written.
         Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
-    Friend AppName As Object
+    ' The company the AOC-4 data is read for: the company worked on.
+    Friend ReadOnly Property AppName As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Const B2001 As String = ""
     Friend Const B2003 As String = ""
     Friend Const Ba0022 As String = ""

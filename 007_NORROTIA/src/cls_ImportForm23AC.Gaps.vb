@@ -221,8 +221,9 @@ Partial Class cls_ImportForm23AC
         Public Shared Function CheckNull(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Shared Function CopyFile(ParamArray args() As Object) As String
-            Return ""
+        Public Shared Function CopyFile(ByVal sourcePath As Object, ByVal targetPath As Object) As Boolean
+            System.IO.File.Copy(CStr(sourcePath), CStr(targetPath), True)
+            Return True
         End Function
         Public Shared Function CountryID(ParamArray args() As Object) As String
             Return ""
@@ -255,8 +256,12 @@ Partial Class cls_ImportForm23AC
     Friend FYearPr As Object
     Friend FYearPre As Object
     Friend FYearPreNumber As Object
-    Friend Function GetCommon(ByVal arg1 As Object) As Object
-        Return Nothing
+    ' The text of the first element of that name in the file's Final_XBRL_Document part; "" when none.
+    Friend Function GetCommon(ByVal tagName As Object) As String
+        If XmlDoc_Company Is Nothing Then Return ""
+        Dim nodes As System.Xml.XmlNodeList = XmlDoc_Company.GetElementsByTagName(CStr(tagName))
+        If nodes.Count = 0 Then Return ""
+        Return nodes.Item(0).InnerText.Trim
     End Function
     Friend Const GIOR_IVA_ALREADY_IMPORTED As String = ""
     Friend ID_CODICE_FORNITURA As Object
@@ -266,8 +271,18 @@ Partial Class cls_ImportForm23AC
     Friend Sub load_contexts()
     End Sub
     Friend NotInheritable Class m_utility
-        Public Shared Function UnZipAFile(ParamArray args() As Object) As String
-            Return ""
+        ' Writes the first file held in the zip archive to targetFile; False when the file is no zip.
+        Public Shared Function UnZipAFile(ByVal zipPath As String, ByVal targetFile As String) As Boolean
+            Try
+                Using archive As System.IO.Compression.ZipArchive = System.IO.Compression.ZipFile.OpenRead(zipPath)
+                    Dim entry = archive.Entries.FirstOrDefault(Function(en) en.Name <> "")
+                    If entry Is Nothing Then Return False
+                    System.IO.Compression.ZipFileExtensions.ExtractToFile(entry, targetFile, True)
+                End Using
+                Return True
+            Catch ex As System.IO.InvalidDataException
+                Return False
+            End Try
         End Function
     End Class
     ' Message boxes carry the program name as their title.

@@ -202,5 +202,23 @@ Namespace XmlImport
             Assert.Equal(1, company.Rows.Count)
             Assert.Equal(1, Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub XmlMenusOpenTheirScreensForTheCompanyAndYear()
+            Exec("INSERT INTO DesignationMas (Designation, IsActive) VALUES ('Director', 'A')")
+            ' The main window's launchers, run as their menu items run them (the window itself is not
+            ' shown: its start-up timers are no part of these jobs).
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            For Each handler In {"GenerateXMLToolStripMenuItem_Click", "mnu_GenXml_Click", "mnu_Form66_Click", "mnu_XMLGen20B_Click"}
+                GetType(MdiMain).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
+                Pump(500)
+            Next
+            Dim opened = main.MdiChildren.Select(Function(f) f.GetType().Name).ToList()
+            Assert.True(opened.Contains("frm_GenerateXml"), String.Join(",", opened) & String.Join("|", m_Messages))
+            Assert.Contains("frm_GenerateXML23ACA", opened)
+            Assert.Contains("frm_FORM66", opened)
+            Assert.Contains("frm_XMLGen20B", opened)
+        End Sub
     End Class
 End Namespace
