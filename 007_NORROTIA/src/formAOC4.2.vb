@@ -166,8 +166,8 @@ Partial Public Class formAOC4
             SaveCertData()
             SaveEspenditure()
 
-            ' A return value of 0 means success; any other value takes the error branch.
-            If aoc4bl.Insert(Common.Glob.sUCie, exc1) = 0 Then
+            ' Insert gives True once every record is written; False takes the error branch.
+            If aoc4bl.Insert(Common.Glob.sUCie, exc1) Then
                 ' After a successful insert the controls are reloaded from the database, so each
                 ' control's Tag holds the stored id for the next save.
                 Common.GenFunction.FormControlsState(Me, False, "", "", "", "", "", "", "", "")

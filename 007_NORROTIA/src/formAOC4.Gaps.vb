@@ -10,8 +10,8 @@ Partial Class formAOC4
         Public Shared Col_Inc As Object
         Public Shared Col1Major_Inc As Object
     End Class
-    Private CBcaph7_1 As Object
-    Private CBcaph7_2 As Object
+    Private CBcaph7_1 As New WebControl.WebCombo
+    Private CBcaph7_2 As New WebControl.WebCombo
     Private Sub CertBind()
     End Sub
     Private ColumnCodeName As Object
@@ -73,10 +73,14 @@ Partial Class formAOC4
     Private Function checkTranDecimal() As Object
         Return Nothing
     End Function
-    Private Function checkingForm() As Object
-        Return Nothing
+    ' The check before a save is the declaration's own validation.
+    Private Function checkingForm() As Boolean
+        Return validateDeclaration()
     End Function
-    Private classMessage As Object
+    ' The message shown once the answers are saved.
+    Private NotInheritable Class classMessage
+        Public Const Success As String = "Form AOC-4 details saved successfully."
+    End Class
     Private colAOCAmount As Object
     Private colAOCAmountPrev As Object
     Private colAOCBagianID As Object
@@ -118,9 +122,10 @@ Partial Class formAOC4
     Private label495 As Object
     Friend WithEvents lblAmount As New Label
     Friend WithEvents lblValue As New Label
-    Friend WithEvents lblYear1 As New Label
-    Friend WithEvents lblYear2 As New Label
-    Friend WithEvents lblYear3 As New Label
+    ' The three financial years before the one worked on, whose amounts the save files under them.
+    Friend WithEvents lblYear1 As New Label With {.Name = "lblYear1", .Text = CStr(Common.Glob.GetFYear() - 1)}
+    Friend WithEvents lblYear2 As New Label With {.Name = "lblYear2", .Text = CStr(Common.Glob.GetFYear() - 2)}
+    Friend WithEvents lblYear3 As New Label With {.Name = "lblYear3", .Text = CStr(Common.Glob.GetFYear() - 3)}
     Private opLeaseAgreement1 As Object
     Private opLeaseAgreement10 As Object
     Private opLeaseAgreement2 As Object

@@ -220,5 +220,22 @@ Namespace XmlImport
             Assert.Contains("frm_FORM66", opened)
             Assert.Contains("frm_XMLGen20B", opened)
         End Sub
+
+        <Fact>
+        Public Sub FormAOC4SavesItsAnswersForTheYear()
+            Dim frm As New formAOC4
+            m_UnderTest.Add(frm)
+            frm.SendOption()
+            frm.Show()
+            Pump(800)
+            ' The answer boxes the save reads (made with the form).
+            Dim ctl = Function(name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
+            ctl("TextBox1").Text = "CSR committee formed"
+            ctl("TextBox2").Text = "Education"
+            DirectCast(ctl("btnSave"), Button).PerformClick()
+            Pump(800)
+            Dim saved = Rows("SELECT DataInput FROM Form_AOC4")
+            Assert.True(saved.Rows.Cast(Of DataRow).Any(Function(r) CStr(r(0)) = "CSR committee formed"), String.Join("|", m_Messages))
+        End Sub
     End Class
 End Namespace
