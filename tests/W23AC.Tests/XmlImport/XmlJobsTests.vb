@@ -25,6 +25,8 @@ Namespace XmlImport
                       Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            ' Names registered by earlier tests point at their own folders: this test's database replaces them.
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, DatabaseSetup.DBOrganisation)
             Dim bll As New W23ACBLL.CompanyMaster
             bll.Data_CompanyList.CompanyName = "Acme Private Limited"
             bll.AddCompanyList()
@@ -210,6 +212,7 @@ Namespace XmlImport
             ' shown: its start-up timers are no part of these jobs).
             Dim main As New MdiMain
             m_UnderTest.Add(main)
+            gg_MdiMain = main
             For Each handler In {"GenerateXMLToolStripMenuItem_Click", "mnu_GenXml_Click", "mnu_Form66_Click", "mnu_XMLGen20B_Click"}
                 GetType(MdiMain).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
                 Pump(500)
