@@ -29,7 +29,7 @@ Partial Public Class cls_ImportForm23AC
     ''' Working-copy path. OpenXmlFile copies the chosen file here, and both import entry points
     ''' load the XML from this path, not from the user's original file.
     ''' </summary>
-    Dim P_IdxPath As String
+    Dim P_IdxPath As String = Application.StartupPath + "\Temp_xml_file.xml"
     Dim P_IdxDoc As XmlDocument
     ''' <summary>
     ''' Holds only the first Final_XBRL_Document element, reloaded as its own document, so every

@@ -237,7 +237,12 @@ Partial Class cls_ImportForm23AC
         Public Shared Function StateId(ParamArray args() As Object) As String
             Return ""
         End Function
-        Public Const UserLogId As String = ""
+        ' The id the imports pass to the data layer's Insert as the company: the company worked on.
+        Public Shared ReadOnly Property UserLogId As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
     End Class
     Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_NOME As Object
     Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_PERIODO_IMPOSTA As Object
@@ -248,7 +253,10 @@ Partial Class cls_ImportForm23AC
         Return True
     End Function
     Friend DatasetNewTag As Object
-    Friend Sub DeleteTagData(ByVal arg1 As Object)
+    ' Removes the tags of that kind stored for the company and the year chosen.
+    Friend Sub DeleteTagData(ByVal tagKind As Object)
+        Dim tagBll As New W23ACBLL.FinancialTag_BLL
+        tagBll.DeleteFinanceTagdata(Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear, CLSCompny.c_CompId, CStr(tagKind))
     End Sub
     Friend dtResult As Object
     Friend FYearCr As Integer
@@ -268,7 +276,20 @@ Partial Class cls_ImportForm23AC
     Friend Sub importAttachment()
     End Sub
     Friend Const INFO_ALREADY_IMPORTED As String = ""
+    ' The instance's contexts (table Context: ContextId, FYear = the year its period ends). The
+    ' database keeps no numbered context tables, so get_context finds none in them.
     Friend Sub load_contexts()
+        ds_context = New DataSet
+        Dim dt As DataTable = ds_context.Tables.Add("Context")
+        dt.Columns.Add("ContextId", GetType(String))
+        dt.Columns.Add("FYear", GetType(Integer))
+        For Each ctx As System.Xml.XmlElement In xmlDoc.GetElementsByTagName("xbrli:context")
+            Dim periodEnd As System.Xml.XmlNodeList = ctx.GetElementsByTagName("xbrli:endDate")
+            If periodEnd.Count = 0 Then periodEnd = ctx.GetElementsByTagName("xbrli:instant")
+            If periodEnd.Count > 0 AndAlso periodEnd.Item(0).InnerText.Trim.Length >= 4 Then
+                dt.Rows.Add(ctx.GetAttribute("id"), CInt(Val(periodEnd.Item(0).InnerText.Trim.Substring(0, 4))))
+            End If
+        Next
     End Sub
     Friend NotInheritable Class m_utility
         ' Writes the first file held in the zip archive to targetFile; False when the file is no zip.
@@ -294,24 +315,74 @@ Partial Class cls_ImportForm23AC
     Friend MSG_ADD As Object
     Friend MSG_ALREADY_EXISTS As Object
     Friend myRow As Object
-    Friend Sub ReadTagData(ByVal arg1 As Object)
+    ' The elements inside the document's section of that name (e.g. <ProfitLoss><Revenue>1500</Revenue>...),
+    ' each an element name and its amount for the year chosen; P_Counter counts them.
+    Private m_ReadTags As New List(Of KeyValuePair(Of String, Double))
+    Friend Sub ReadTagData(ByVal section As Object)
+        m_ReadTags.Clear()
+        Dim sections As System.Xml.XmlNodeList = XmlDoc_Company.GetElementsByTagName(CStr(section))
+        If sections.Count > 0 Then
+            For Each tag As System.Xml.XmlNode In sections.Item(0).ChildNodes
+                If tag.NodeType = System.Xml.XmlNodeType.Element Then
+                    m_ReadTags.Add(New KeyValuePair(Of String, Double)(tag.Name, Val(tag.InnerText.Trim)))
+                End If
+            Next
+        End If
+        P_Counter = m_ReadTags.Count
     End Sub
     Friend Function ReplacetextValueX(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
-    Friend Function save_Balance() As Object
-        Return Nothing
+    ' A first import of a balance sheet (or of a CCF form) goes on only when the instance holds
+    ' contexts, the years its values belong to.
+    Friend Function save_Balance() As Boolean
+        Return ds_context IsNot Nothing AndAlso ds_context.Tables("Context").Rows.Count > 0
     End Function
-    Friend Function save_Ccf() As Object
-        Return Nothing
+    Friend Function save_Ccf() As Boolean
+        Return save_Balance()
     End Function
     Friend Sub save_contexts()
     End Sub
-    Friend Sub save_financialTag(ByVal arg1 As Object)
+    ' Writes each value of the instance (an element carrying a contextRef) as a financial tag of the
+    ' company worked on: element name, amount, the year of its context, the form type.
+    Friend Sub save_financialTag(ByVal formType As Object)
+        Dim tagBll As New W23ACBLL.FinancialTag_BLL
+        For Each fact As System.Xml.XmlElement In xmlDoc.GetElementsByTagName("*")
+            Dim years() As DataRow = ds_context.Tables("Context").Select("ContextId = '" & fact.GetAttribute("contextRef").Replace("'", "''") & "'")
+            If fact.HasAttribute("contextRef") AndAlso years.Length > 0 Then
+                tagBll.Data_finTag.ElementName = fact.LocalName
+                tagBll.Data_finTag.Amount = Val(fact.InnerText.Trim)
+                tagBll.Data_finTag.FYear = CInt(years(0)("FYear"))
+                tagBll.Data_finTag.FlagC1 = fact.GetAttribute("contextRef")
+                tagBll.Data_finTag.FrmType = CStr(formType)
+                tagBll.Data_finTag.FlagN1 = 1 ' a kept tag (FlagN1 0 asks the data layer to delete it)
+                tagBll.AddfinTag()
+            End If
+        Next
+        Dim wex As BrasatiaException.BrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
+        If Not tagBll.Insert(wex, CLSCompny.c_CompId) Then
+            MessageBox.Show(CStr(wex.DatabaseError), MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     Friend Sub SaveCompanyTagData(ByVal arg1 As Object)
     End Sub
-    Friend Sub SaveTagData(ByVal arg1 As Object)
+    ' Writes the tags ReadTagData read as financial tags of the company worked on for the year chosen.
+    Friend Sub SaveTagData(ByVal section As Object)
+        Dim tagBll As New W23ACBLL.FinancialTag_BLL
+        For Each tag As KeyValuePair(Of String, Double) In m_ReadTags
+            tagBll.Data_finTag.ElementName = tag.Key
+            tagBll.Data_finTag.Amount = tag.Value
+            tagBll.Data_finTag.FYear = Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
+            tagBll.Data_finTag.FrmType = CStr(section)
+            tagBll.Data_finTag.FlagN1 = 1
+            tagBll.AddfinTag()
+        Next
+        Dim wex As BrasatiaException.BrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
+        If tagBll.Insert(wex, CLSCompny.c_CompId) Then
+            MessageBox.Show("All Imported data  Saved Successfully.", MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show(CStr(wex.DatabaseError), MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     Friend Sub ShowProgress()
     End Sub

@@ -56,13 +56,21 @@ Namespace XmlImport
         ' Modal message boxes are closed, and their text kept.
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_PickFile IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                    ' Mono's file dialog: the file name goes into its name box, then Open.
+                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
+                    all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = m_PickFile
+                    all.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                    m_PickFile = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                     f.Close()
                 End If
             Next
         End Sub
+
+        Private m_PickFile As String
 
         Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
             Return DirectCast(form.Controls.Find(name, True)(0), T)
@@ -239,6 +247,34 @@ Namespace XmlImport
             Pump(800)
             Dim saved = Rows("SELECT DataInput FROM Form_AOC4")
             Assert.True(saved.Rows.Cast(Of DataRow).Any(Function(r) CStr(r(0)) = "CSR committee formed"), String.Join("|", m_Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Form23ACProfitAndLossImportSavesTheFilesTags()
+            m_PickFile = Fixture("ProfitLoss.xml")
+            Dim objImport As New cls_ImportForm23AC
+            objImport.ImportProfitLoss()
+            Pump(300)
+            Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'ProfitLoss' ORDER BY ID")
+            Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
+            Assert.Equal("Revenue", saved.Rows(0)(0))
+            Assert.Equal(1500000.0, CDbl(saved.Rows(0)(1)))
+            Assert.Equal(2023, CInt(saved.Rows(0)(2)))
+            Assert.Contains("All Imported data  Saved Successfully.", m_Messages)
+        End Sub
+
+        <Fact>
+        Public Sub Form23ACBalanceSheetImportSavesTheInstancesValues()
+            m_PickFile = Fixture("BalanceSheet.xbrl")
+            Dim objImport As New cls_ImportForm23AC
+            objImport.ImportBalanceSheet()
+            Pump(300)
+            Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'Form23AC' ORDER BY ID")
+            Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
+            Assert.Equal("ShareCapital", saved.Rows(1)(0))
+            Assert.Equal(90000.0, CDbl(saved.Rows(1)(1)))
+            Assert.Equal(2022, CInt(saved.Rows(1)(2)))
+            Assert.Contains("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
         End Sub
     End Class
 End Namespace
