@@ -25,6 +25,8 @@ Namespace XmlImport
                       Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            ' Names registered by earlier tests point at their own folders: this test's database replaces them.
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, DatabaseSetup.DBOrganisation)
             Dim bll As New W23ACBLL.CompanyMaster
             bll.Data_CompanyList.CompanyName = "Acme Private Limited"
             bll.AddCompanyList()
@@ -54,13 +56,21 @@ Namespace XmlImport
         ' Modal message boxes are closed, and their text kept.
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_PickFile IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                    ' Mono's file dialog: the file name goes into its name box, then Open.
+                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
+                    all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = m_PickFile
+                    all.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                    m_PickFile = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                     f.Close()
                 End If
             Next
         End Sub
+
+        Private m_PickFile As String
 
         Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
             Return DirectCast(form.Controls.Find(name, True)(0), T)
@@ -201,6 +211,70 @@ Namespace XmlImport
             Dim company = Rows("SELECT CompanyName FROM comaster WHERE CompanyName = 'Acme Software Private Limited'")
             Assert.Equal(1, company.Rows.Count)
             Assert.Equal(1, Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count)
+        End Sub
+
+        <Fact>
+        Public Sub XmlMenusOpenTheirScreensForTheCompanyAndYear()
+            Exec("INSERT INTO DesignationMas (Designation, IsActive) VALUES ('Director', 'A')")
+            ' The main window's launchers, run as their menu items run them (the window itself is not
+            ' shown: its start-up timers are no part of these jobs).
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            For Each handler In {"GenerateXMLToolStripMenuItem_Click", "mnu_GenXml_Click", "mnu_Form66_Click", "mnu_XMLGen20B_Click"}
+                GetType(MdiMain).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
+                Pump(500)
+            Next
+            Dim opened = main.MdiChildren.Select(Function(f) f.GetType().Name).ToList()
+            Assert.True(opened.Contains("frm_GenerateXml"), String.Join(",", opened) & String.Join("|", m_Messages))
+            Assert.Contains("frm_GenerateXML23ACA", opened)
+            Assert.Contains("frm_FORM66", opened)
+            Assert.Contains("frm_XMLGen20B", opened)
+        End Sub
+
+        <Fact>
+        Public Sub FormAOC4SavesItsAnswersForTheYear()
+            Dim frm As New formAOC4
+            m_UnderTest.Add(frm)
+            frm.SendOption()
+            frm.Show()
+            Pump(800)
+            ' The answer boxes the save reads (made with the form).
+            Dim ctl = Function(name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
+            ctl("TextBox1").Text = "CSR committee formed"
+            ctl("TextBox2").Text = "Education"
+            DirectCast(ctl("btnSave"), Button).PerformClick()
+            Pump(800)
+            Dim saved = Rows("SELECT DataInput FROM Form_AOC4")
+            Assert.True(saved.Rows.Cast(Of DataRow).Any(Function(r) CStr(r(0)) = "CSR committee formed"), String.Join("|", m_Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Form23ACProfitAndLossImportSavesTheFilesTags()
+            m_PickFile = Fixture("ProfitLoss.xml")
+            Dim objImport As New cls_ImportForm23AC
+            objImport.ImportProfitLoss()
+            Pump(300)
+            Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'ProfitLoss' ORDER BY ID")
+            Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
+            Assert.Equal("Revenue", saved.Rows(0)(0))
+            Assert.Equal(1500000.0, CDbl(saved.Rows(0)(1)))
+            Assert.Equal(2023, CInt(saved.Rows(0)(2)))
+            Assert.Contains("All Imported data  Saved Successfully.", m_Messages)
+        End Sub
+
+        <Fact>
+        Public Sub Form23ACBalanceSheetImportSavesTheInstancesValues()
+            m_PickFile = Fixture("BalanceSheet.xbrl")
+            Dim objImport As New cls_ImportForm23AC
+            objImport.ImportBalanceSheet()
+            Pump(300)
+            Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'Form23AC' ORDER BY ID")
+            Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
+            Assert.Equal("ShareCapital", saved.Rows(1)(0))
+            Assert.Equal(90000.0, CDbl(saved.Rows(1)(1)))
+            Assert.Equal(2022, CInt(saved.Rows(1)(2)))
+            Assert.Contains("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
         End Sub
     End Class
 End Namespace
