@@ -257,10 +257,10 @@ Partial Public Class frm_Form32
 
 
     ''' <summary>
-    ''' Save button handler; it stages all data, calls the business layer and reports either
-    ''' success or the database error.
+    ''' The save the Save button runs once its checks pass; it stages all data, calls the business
+    ''' layer and reports either success or the database error.
     ''' </summary>
-    Private Sub procDataSave() Handles btn_Save.Click
+    Private Sub procDataSave()
         ' The wait window is shown and DoEvents lets it paint before the business calls, which
         ' block the UI thread.
         frmwait = New frm_wait()

@@ -4,8 +4,9 @@ Partial Class frm_Form32
     Private ALL_DOC_ As Object
     Private Sub Centered()
     End Sub
-    Private Function CheckInput() As Object
-        Return Nothing
+    ' The form's checks before a save.
+    Private Function CheckInput() As Boolean
+        Return validatedata()
     End Function
     Private Dataset_Cbo As Object
     Private Sub DisplayData(ByVal p1 As Object)

@@ -11,11 +11,9 @@ Partial Class frm_Form32
         End Get
     End Property
 
-    ''' <summary>
-    ''' The save behind btn_Save is procDataSave, which handles the same click; nothing more is
-    ''' written here, so a click saves once.
-    ''' </summary>
+    ''' <summary>The save behind btn_Save, run once its checks pass: procDataSave.</summary>
     Private Sub SaveData()
+        procDataSave()
     End Sub
 
     ''' <summary>Qualification shown for a stored value: the combo item at that index, else the value as text.</summary>
