@@ -14,8 +14,9 @@ Partial Class FRM_Form5
     Friend Function GetCodeDescription(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Function IsValidData(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The form's checks before a save.
+    Friend Function IsValidData(ParamArray args() As Object) As Boolean
+        Return CheckValData()
     End Function
     Friend Sub WindowFormRetainer(ParamArray args() As Object)
     End Sub
