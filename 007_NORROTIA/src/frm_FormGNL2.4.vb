@@ -151,7 +151,7 @@ Partial Public Class frm_FormGNL2
         End If
     End Sub
     ''' <summary>
-    ''' Works only when the table has rows. Each call matches a label's Tag to a VARIAB row. The
+    ''' Works only when the table has rows. Each call matches a label's Tag to an ElementName row. The
     ''' overload is chosen by the control's type: picker, text box or combo. Data is cleared at the
     ''' end in every case, so showing the record again needs another Get_Data.
     ''' </summary>
@@ -197,7 +197,7 @@ Partial Public Class frm_FormGNL2
 
 
     ''' <summary>
-    ''' Only the first row whose VARIAB equals the label's Tag is used; if none matches, the picker
+    ''' Only the first row whose ElementName equals the label's Tag is used; if none matches, the picker
     ''' is left untouched. When TypeCode equals TVal, the picker is checked and its Value is left as
     ''' it was. Otherwise it is unchecked, and its Value comes from NumberToDate on TypeCode.
     ''' TypeVal is kept in Tag either way.

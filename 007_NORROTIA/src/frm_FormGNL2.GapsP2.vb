@@ -62,6 +62,7 @@ Partial Public Class frm_FormGNL2
     Friend WithEvents dtpDataComp3 As New DateTimePicker
     Friend WithEvents dtpDataComp4 As New DateTimePicker
     Friend WithEvents dtpDataComp5 As New DateTimePicker
+    ' A label's Tag is the element name Save stores its field's value under (Tbl_FormGNL2.ElementName).
     Friend WithEvents lblDData_inputDt1 As New Label With {.Tag = "DData_inputDt1"}
     Friend WithEvents lblDData_inputDt2 As New Label With {.Tag = "DData_inputDt2"}
     Friend WithEvents lblDataApprovazione As New Label With {.Tag = "DataApprovazione"}
