@@ -39,6 +39,12 @@ Namespace EForms1
             Assert.NotSame(frm, again)
             Assert.Equal("AAACA1234B", Field(Of TextBox)(again, "tbxCodfisc").Text)
             Assert.Equal("Annual return 2", Field(Of TextBox)(again, "tbxNomeRap").Text)
+
+            ' The E-forms panel's GNL-2 launcher (U3 Form28) checks the same year and form type.
+            chooser = Nothing
+            Launch(Field(Of Object)(Main, "MainWindoProgress"), "Form28")
+            chooser = Opened(Of frm_FormGNL2_NewOrUpdate)()
+            Assert.NotNull(chooser)
         End Sub
     End Class
 End Namespace
