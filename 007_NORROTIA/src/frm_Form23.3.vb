@@ -82,6 +82,8 @@ Partial Public Class frm_Form23
         FillResolutionInformationOptions()
         FillDetailsOfResolutionList()
         FillDetailsOfAgreementList()
+        ' A filing opened from the chooser comes back into the form, and the next save updates it.
+        If Form23_ID > 0 Then LoadForm23(Form23_ID)
 
     End Sub
 

@@ -96,6 +96,46 @@ Partial Public Class frm_Form23
         ProfileId = asq
     End Sub
 
+    ''' <summary>Fills the controls the save (atv) reads from the saved filing, field for field, and makes it the filing saved next.</summary>
+    Private Sub LoadForm23(ByVal Form23_ID As Integer)
+        Dim rows() As DataRow = New W23ACBLL.Form23_BLL().GetData(CompanyID, FinYear).Tables(ENM23_H.TBL_FORM_23).Select("ID = " & Form23_ID)
+        If rows.Length = 0 Then Exit Sub
+        Dim r As DataRow = rows(0)
+        asq = Form23_ID
+        n2f0fd1e89b8de1d57292742e.Checked = (SafeString(r("DataInput1")) = "1")
+        n83891d7fe85c33e52c8b4e58.Checked = (SafeString(r("DataInput2")) = "1")
+        ne7cf46a078fed4fafd0b5e3a.Text = SafeString(r("DataInput3"))
+        LoadDate(n2b4c342f5433ebe591a1da77, r("DataInput4"))
+        nca358758f6d27e6cf4527293.SelectedIndex = nca358758f6d27e6cf4527293.FindItemData(SafeString(r("DataInput5")))
+        n60f36778672960a29dea1793.SelectedIndex = n60f36778672960a29dea1793.FindItemData(SafeString(r("FlagC1")))
+        nabaf3907d9d8ae0f0abff3e5.Text = SafeString(r("FlagC2"))
+        nc555eab45d08845ae9f10d45.Text = SafeString(r("DataInput6"))
+        n36a9e7f1c95b82ffb99743e0.Checked = (SafeString(r("DataInput7")) = "1")
+        necabcf9456f655b8133caeb0.Checked = (SafeString(r("DataInput8")) = "1")
+        n76041893ded822cad95e7825.Text = SafeString(r("DataInput9"))
+        ne8546cc76760ca144478fd5a.Text = SafeString(r("DataInput10"))
+        n57a811f1ed181bb2fd2786c1.SelectedIndex = n57a811f1ed181bb2fd2786c1.FindItemData(SafeString(r("DataInput11")))
+        LoadDate(n4a095b18e3bbcbddb68389e0, r("DataInput12"))
+        LoadDate(nbd6e29718aa3b7dd0d1df56c, r("DataInput13"))
+        LoadDate(n730cf5cef8fe9097fe1f450c, r("DataInput14"))
+        LoadDate(n4e354948009000152409650b, r("DataInput15"))
+        ne707bb0255363ce4af4d59c8.Checked = (SafeString(r("DataInput16")) = "1")
+        nf5ced90fd1be73a76a863237.Checked = (SafeString(r("DataInput16")) = "0")
+        n8655173af1ec080de2dae0c6.SelectedIndex = n8655173af1ec080de2dae0c6.FindItemData(SafeString(r("DataInput17")))
+        n067dba1d4cb3765f24fcd163.Text = SafeString(r("DataInput18"))
+        na8d5dd63fba471ebcb1f3e8f.Checked = (SafeString(r("DataInput19")) = "1")
+        n421dd6c30feb9149b349ae67.Checked = (SafeString(r("DataInput19")) = "0")
+        LoadDate(n556fc67dccaa745d4770d698, r("DataInput20"))
+        auh()
+    End Sub
+
+    ''' <summary>A saved yyyyMMdd date back into its picker; no date leaves the picker unticked.</summary>
+    Private Sub LoadDate(ByVal dtp As DateTimePicker, ByVal value As Object)
+        Dim d As Date = WebControlCS.UtilHelper.NumberToDate(SafeString(value))
+        dtp.Checked = (d <> Date.MinValue)
+        If dtp.Checked Then dtp.Value = d
+    End Sub
+
     ''' <summary>The liquidator list frm_AddLiquidator works on (it is opened with this list's selected index).</summary>
     Friend ReadOnly Property lvw_List As ListView
         Get

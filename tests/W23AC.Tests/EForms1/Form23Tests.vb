@@ -41,7 +41,26 @@ Namespace EForms1
             Launch(Main, "ITRRIT_Form23")
             Dim chooser = Opened(Of frm_Form23_NewOrUpdate)()
             Assert.NotNull(chooser)
-            Assert.Equal(1, Field(Of ListView)(chooser, "lvw_Form23_Data").Items.Count)
+            Dim list = Field(Of ListView)(chooser, "lvw_Form23_Data")
+            Assert.Equal(1, list.Items.Count)
+
+            ' Opened from the chooser, the filing's values come back and a second save updates it.
+            list.Items(0).Selected = True
+            Field(Of Button)(chooser, "btn_update").PerformClick()
+            Pump()
+            frm = Opened(Of frm_Form23)()
+            Assert.Equal("Mumbai", Field(Of TextBox)(frm, "ne7cf46a078fed4fafd0b5e3a").Text)
+            Assert.True(Field(Of CheckBox)(frm, "n83891d7fe85c33e52c8b4e58").Checked)
+            Assert.True(Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked)
+            Field(Of TextBox)(frm, "ne7cf46a078fed4fafd0b5e3a").Text = "Pune"
+            ' Nothing lists designations or signatories in these combos, so their text is typed again.
+            Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text = "Director"
+            Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text = "Anil Kumar"
+            Field(Of Button)(frm, "cmdSave").PerformClick()
+            Pump()
+            rows = Query("SELECT * FROM tblForm23")
+            Assert.Equal(1, rows.Rows.Count)
+            Assert.Equal("Pune", rows.Rows(0)("dataInput3"))
         End Sub
     End Class
 End Namespace
