@@ -255,11 +255,9 @@ Public Class Form1A_DALC
                                                         End While
 
                                                     End If 'cureentSubID > 0 'Saved 1a Data
-                                                    ' After one new Form1A row and its children are
-                                                    ' processed the loop exits. At most one Form1A row
-                                                    ' is inserted per call.
+                                                    ' The loop goes on with the next Form1A row; the
+                                                    ' children were saved with the first.
                                                     myWebException.Message = [BrasatiaException].BrasatiaMessage.OperationOK
-                                                    Exit While
                                                 Else
                                                     ' A Form1A insert that reports no affected rows
                                                     ' stops the loop with an error, and the transaction
@@ -279,6 +277,8 @@ Public Class Form1A_DALC
                                         ' back.
                                         If myWebException.Message = [BrasatiaException].BrasatiaMessage.ErrorInOperation Then Exit While
                                     End While
+                                    ' As on the update path, the filing's ID is what Insert returns.
+                                    currSubID = currMainID
                                 End If 'currMainID
                             Else
                                 ' The alist_Form1A_2 insert affected no rows, so nothing else is

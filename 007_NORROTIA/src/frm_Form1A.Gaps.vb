@@ -91,7 +91,11 @@ Partial Class frm_Form1A
         finYear = Global.NORROTIA.FinYear
         FillForm1AData()
     End Sub
+    ' The promoter rows and the ticked directors go to the same business object (Promoter, Directors).
     Friend Sub fn_Set_Promoter_Details()
+        arrForm1A = New ArrayList
+        Promoter()
+        Directors()
     End Sub
     ' The record just saved becomes the one the form works on, so the next save updates it.
     Friend Sub fn_Update_Saved_ID(ByVal arg1 As Object)

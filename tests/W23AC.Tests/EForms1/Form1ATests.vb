@@ -24,11 +24,14 @@ Namespace EForms1
             Assert.Equal(1, head.Rows.Count)
             Assert.Equal("Acme Private Limited", head.Rows(0)("DataInput1"))
             Assert.Equal(CDbl(Year), CDbl(head.Rows(0)("FlagN1")))
-            Dim rows = Query("SELECT * FROM Form1A").Rows.Count
-            Assert.True(rows > 0)
+            ' Every field staged is a detail row of the filing, not only the first.
+            Dim rows = Query("SELECT * FROM Form1A").Rows
+            Assert.True(rows.Count > 50)
+            Assert.Contains(rows.Cast(Of DataRow), Function(r) r("DataInput").ToString = "Mumbai")
             Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = False
             Pump()
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
+            Assert.Equal(rows.Count, Query("SELECT * FROM Form1A").Rows.Count)
         End Sub
     End Class
 End Namespace
