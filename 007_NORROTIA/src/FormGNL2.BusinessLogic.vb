@@ -44,6 +44,8 @@ Partial Public Class frm_FormGNL2
             xmlsrc = System.Windows.Forms.Application.StartupPath & "\XML\TMPxml.xml"
             xmlDestinationPath = System.Windows.Forms.Application.StartupPath & "\XML\" & Date.Now.ToString("yyyyMMdd") & "_8833.xml"
             pdfPath = System.Windows.Forms.Application.StartupPath & "\XML\" & Date.Now.ToString("yyyyMMdd") & ".pdf"
+            ' The XML is written into this folder, which may not be there yet.
+            Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & "\XML")
             ' DoEvents lets the form repaint before the blocking generation work starts.
             Application.DoEvents()
 

@@ -24,6 +24,13 @@ Namespace EForms1
             Pump()
             Assert.Equal(1, Query("SELECT * FROM Tbl_FormGNL2_2").Rows.Count)
             Assert.Equal(12, Query("SELECT * FROM Tbl_FormGNL2").Rows.Count)
+            ' Its XML is written into the program's XML folder.
+            Dim xml = IO.Path.Combine(Application.StartupPath, "XML", Date.Now.ToString("yyyyMMdd") & "_8833.xml")
+            IO.File.Delete(xml)
+            Field(Of Button)(frm, "btn_xbrl").PerformClick()
+            Pump()
+            Assert.True(IO.File.Exists(xml))
+            IO.File.Delete(xml)
             frm.Close()
 
             ' Reopened: the chooser lists the record, and choosing it shows what was saved.
