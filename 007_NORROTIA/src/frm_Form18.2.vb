@@ -47,6 +47,8 @@ Partial Public Class frm_Form18
         _Form18_Frm_Type = FrmType
         _DataNature_ID = GCPE.GetDataNatureID()
         _Form18_ID = Form18_ID
+        ' The generate step works on the year chosen.
+        i_Selectedyear = FinYear
         Call loadDropDowns66()
         Call loadDesignation()
         Call GetMonth(WebCmbMonth)

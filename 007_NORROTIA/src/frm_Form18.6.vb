@@ -118,7 +118,7 @@ Partial Public Class frm_Form18
             waitForm = New frm_wait
             waitForm.Show()
             System.Windows.Forms.Application.DoEvents()
-            Dim Frm18 As New cls_GenerateXML_FormINC22(i_Selectedmonth, i_Selectedyear)
+            Dim Frm18 As New cls_GenerateXML_FormINC22(i_Selectedyear, i_Selectedmonth)
             Dim Sum As frm_Validationsumlist
             ' The XML is written only when validation passes. On failure this form closes and the
             ' collected ErrorSummary opens in a non-modal list.

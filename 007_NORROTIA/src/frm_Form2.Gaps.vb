@@ -130,10 +130,16 @@ Partial Class frm_Form2
     Friend txtGroupJ1 As New TextBox
     Friend txtGroupJ2 As New TextBox
     Friend txtGroupJ3 As New TextBox
+    ' The cash and non-cash allotment rows go to the business object of the save (the grid readers of frm_Form2.6.vb).
     Friend Sub AddForm2_2(ParamArray args() As Object)
+        Form2_BLLObj = bll
+        GetDataFromGridcntrl_Shares()
     End Sub
     Friend Sub AddForm2_3(ParamArray args() As Object)
+        Form2_BLLObj = bll
+        GetDataFromGridcntrl_NonCashShares()
     End Sub
+    ' Form2_BLL holds no further list (header, cash, non-cash and second table only): nothing more is staged.
     Friend Sub AddForm2_4(ParamArray args() As Object)
     End Sub
     Friend Sub AddForm2_5(ParamArray args() As Object)
