@@ -24,6 +24,13 @@ Namespace EForms1
             Pump()
             Assert.Equal(1, Query("SELECT * FROM Tbl_FormGNL2_2").Rows.Count)
             Assert.Equal(12, Query("SELECT * FROM Tbl_FormGNL2").Rows.Count)
+            ' Its XML is written into the program's XML folder.
+            Dim xml = IO.Path.Combine(Application.StartupPath, "XML", Date.Now.ToString("yyyyMMdd") & "_8833.xml")
+            IO.File.Delete(xml)
+            Field(Of Button)(frm, "btn_xbrl").PerformClick()
+            Pump()
+            Assert.True(IO.File.Exists(xml))
+            IO.File.Delete(xml)
             frm.Close()
 
             ' Reopened: the chooser lists the record, and choosing it shows what was saved.
@@ -39,6 +46,12 @@ Namespace EForms1
             Assert.NotSame(frm, again)
             Assert.Equal("AAACA1234B", Field(Of TextBox)(again, "tbxCodfisc").Text)
             Assert.Equal("Annual return 2", Field(Of TextBox)(again, "tbxNomeRap").Text)
+
+            ' The E-forms panel's GNL-2 launcher (U3 Form28) checks the same year and form type.
+            chooser = Nothing
+            Launch(Field(Of Object)(Main, "MainWindoProgress"), "Form28")
+            chooser = Opened(Of frm_FormGNL2_NewOrUpdate)()
+            Assert.NotNull(chooser)
         End Sub
     End Class
 End Namespace
