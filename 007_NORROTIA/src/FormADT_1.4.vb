@@ -107,6 +107,7 @@ Partial Public Class FormADT_1
         Dim Defaultpath As String = Application.StartupPath
         Dim tempxmlfilepath As String = "\XBRLOutput\" & Format(DateTime.Now, "dd_MMM_yyyy_hhmmss") & "_ADT1.xml"
         Dim FinalXMLSavepath As String = Defaultpath + tempxmlfilepath
+        IO.Directory.CreateDirectory(Defaultpath & "\XBRLOutput")
         Application.DoEvents()
 
         Dim frmWait As New frm_wait

@@ -34,9 +34,11 @@ Partial Class FormADT_1
         Public Shared msg_AllControl_To_Blank As Object
         Public Shared recordsuccessfully_deleted As Object
     End Class
-    Friend Function SendOption(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
-    End Function
+    ' The launchers pass the mode and the saved form's id: the XML is written for the year worked on and that form.
+    Friend Sub SendOption(ByVal FrmType As String, ByVal MasterRecordId As Integer)
+        yearid = FinYear
+        month = MasterRecordId
+    End Sub
     Friend msg_heading As Object
     Friend lbl24 As New Label
     Friend rdobx23ba As New RadioButton
@@ -83,7 +85,12 @@ Partial Class FormADT_1
     End Sub
     Friend Sub adt1_InMemori(ParamArray args() As Object)
     End Sub
-    Friend sys_GetId As Object
+    ' The save passes this as the company id: the company worked on.
+    Friend ReadOnly Property sys_GetId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Sub adt1_Incaltec(ParamArray args() As Object)
     End Sub
     Friend Sub adt1_IncLoader(ParamArray args() As Object)

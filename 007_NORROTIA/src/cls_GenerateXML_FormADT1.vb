@@ -85,6 +85,7 @@ Public Class cls_GenerateXML_FormADT1
     ''' </summary>
     Public Function Validate() As Boolean
         Call LoadData()
+        Return Me._errorSummary.Count = 0
     End Function
     ''' <summary>
     ''' Maps a layout tag name to its value. The first case whose label matches decides the result,

@@ -1,9 +1,10 @@
+Imports System.IO
 Imports System.Windows.Forms
 Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>The ADT-1 add-auditor dialog, as the ADT-1 grid's first column opens it.</summary>
+    ''' <summary>ADT-1 as MdiMain.7's launcher opens it, and its add-auditor dialog.</summary>
     Public Class Adt1Tests
         Inherits EFormTestBase
 
@@ -20,6 +21,20 @@ Namespace EForms2
             Field(Of Button)(f, "btn_Add").PerformClick()
             Assert.Empty(m_Closed)
             Assert.False(f.Visible)
+        End Sub
+
+        <Fact>
+        Public Sub Adt1WritesItsXmlForTheYearWorkedOn()
+            Dim f As New FormADT_1
+            f.GetType().GetMethod("SendOption", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {"EDIT", 0})
+            Open(f)
+            Dim folder = Path.Combine(Application.StartupPath, "XBRLOutput")
+            Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
+            ' Its XML structure is read under hidden names, so the file holds what they give.
+            Member(Of Button)(f, "tlb_windows").PerformClick()
+            Dim written = Directory.GetFiles(folder).OrderByDescending(Function(x) File.GetLastWriteTime(x)).ToList()
+            Assert.Equal(before + 1, written.Count)
+            File.Delete(written(0))
         End Sub
     End Class
 End Namespace
