@@ -36,5 +36,14 @@ Namespace EForms2
             Assert.Equal(before + 1, written.Count)
             File.Delete(written(0))
         End Sub
+
+        <Fact>
+        Public Sub Adt1ChecklistFindsItsShippedTemplates()
+            Dim print As New ClsPrintRtf
+            print.rtfpath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PrintformatXBRL")
+            print.GetBookMarklist("Accountant")
+            print.GetBookMarklist("AppAuditor")
+            Assert.Empty(m_Closed)
+        End Sub
     End Class
 End Namespace
