@@ -464,8 +464,9 @@ Public Class DebentureTransfer
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function GetTableName() As String
-        ' A fixed literal, unaffected by field values or by the constructor's constant.
-        Return "tbl_debenturetranfer"
+        ' A fixed literal, unaffected by field values or by the constructor's constant: the table
+        ' the MGT-7 data layer reads and deletes the transfers from.
+        Return "tbl_FormMGT7_Debenture"
     End Function
     ''' <summary>
     ''' Record Id

@@ -5136,14 +5136,31 @@ CREATE TABLE [Tbl_MstrForm_INC] (
   [FlagN3] DOUBLE DEFAULT 0
 );
 
--- The MGT-7 debenture transfers are saved in tbl_debenturetranfer with the financial year in FlagN1;
--- the data layer reads and deletes them as tbl_FormMGT7_Debenture by FY.
+-- The MGT-7 debenture transfers: saved with the financial year in FlagN1, read and deleted by FY.
 DROP TABLE [tbl_FormMGT7_Debenture];
-CREATE VIEW [tbl_FormMGT7_Debenture] AS SELECT *, [FlagN1] AS [FY], [FlagN1] AS [fyear] FROM [tbl_debenturetranfer];
-CREATE TRIGGER [tbl_FormMGT7_Debenture_Delete] INSTEAD OF DELETE ON [tbl_FormMGT7_Debenture]
-BEGIN
-  DELETE FROM [tbl_debenturetranfer] WHERE [Id] = OLD.[Id];
-END;
+CREATE TABLE [tbl_FormMGT7_Debenture] (
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Regdate] INT DEFAULT 0,
+  [TransferType] TEXT COLLATE NOCASE,
+  [Numofshare] TEXT COLLATE NOCASE,
+  [Amount] TEXT COLLATE NOCASE,
+  [LedgerfolioTransferor] TEXT COLLATE NOCASE,
+  [TranferoeFName] TEXT COLLATE NOCASE,
+  [TranferoeMName] TEXT COLLATE NOCASE,
+  [TranferoeLName] TEXT COLLATE NOCASE,
+  [TransfereeFName] TEXT COLLATE NOCASE,
+  [TransfereeMName] TEXT COLLATE NOCASE,
+  [TransfereeLName] TEXT COLLATE NOCASE,
+  [LedgerfolioTransferee] TEXT COLLATE NOCASE,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FY] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL,
+  [fyear] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL
+);
 
 -- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
 CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];

@@ -27,7 +27,7 @@ Namespace EForms2
             Field(Of Button)(f, "btn_save").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("saved succesfully"))
-            Dim saved = Rows("SELECT FlagN1, Numofshare FROM tbl_debenturetranfer")
+            Dim saved = Rows("SELECT FlagN1, Numofshare FROM tbl_FormMGT7_Debenture")
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal(2023L, CLng(saved.Rows(0)("FlagN1")))
             f.Close()
