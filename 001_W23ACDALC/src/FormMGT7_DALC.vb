@@ -212,6 +212,18 @@ Partial Public Class FormMGT7_DALC
 
                 ds.Merge(conn_Ac.GetDataSet(comand_master, String_master_tables, String_master_values))
 
+                ' The screen's saved answers for the year and form (its Yes/No/Not applicable options and
+                ' the date when one was given), under the name and columns the screen reads them by.
+                Dim comand_info As New OleDbCommand
+                Dim String_info_tables As New ArrayList
+                Dim String_info_values As New ArrayList
+                String_info_tables.Add("select Id, Data, ElementName AS DataField_Name from GeneralInformationNewTbl where MCAFyear = ? and Flagc1 = ? and Data <> ''")
+                String_info_values.Add("Generalinfo_Multi_Option")
+                comand_info.CommandType = CommandType.Text
+                comand_info.Parameters.AddWithValue("?", Fyear)
+                comand_info.Parameters.AddWithValue("?", _frmtype)
+                ds.Merge(conn_Ac.GetDataSet(comand_info, String_info_tables, String_info_values))
+
             End If
         Catch ex As Exception
 

@@ -32,7 +32,12 @@ Namespace EForms2
             Assert.Equal(2023L, CLng(saved.Rows(0)("FlagN1")))
             f.Close()
 
-            Dim g = OpenDebentures()
+            ' Reopened, the saved answers choose the sheet again and it shows the saved row.
+            Dim g As New DebenturesTransfer
+            g.Sendoption()
+            Open(g)
+            Assert.True(Field(Of RadioButton)(g, "rb_dettailsbeingNO").Checked)
+            Assert.True(Field(Of RadioButton)(g, "rb_SeparateNO").Checked)
             Dim again = Member(Of Object)(g, "AxSpreadsheet1").ActiveSheet
             Assert.Equal("11002001", CStr(again.Range("D25").Value))
             Assert.Equal("Ram", CStr(again.Range("L25").Value))
