@@ -16,7 +16,7 @@ Public Class Additionaldetails
    ''' </summary>
    Dim ObjDoc As W23ACBLL.DirectorMaster
    ''' <summary>
-   ''' Director list for the project, with the tables "DirectorDetails" and "DirectorDesignation";
+   ''' Director list for the project, with the tables "DirectorMast" and "DirectorDesignation";
    ''' every name and designation lookup on this form reads it.
    ''' </summary>
    Dim datass As DataSet
@@ -95,8 +95,8 @@ Public Class Additionaldetails
    End Sub
    ''' <summary>
    ''' Builds the director combo in column 0 of the pay grid. The first item is the "[Name]"
-   ''' placeholder. Each director then adds its full name followed by " (" plus F_Name or
-   ''' DirectorName plus ")". The same text is the key in the Tag hashtable, with AvgCount as the
+   ''' placeholder. Each director then adds its full name followed by " (" plus Name or
+   ''' DIN plus ")". The same text is the key in the Tag hashtable, with DesignationID as the
    ''' value, and CellValueChanged uses that hashtable to find the designation. Clearing first keeps
    ''' a reload after a save from doubling the items.
    ''' </summary>
@@ -110,11 +110,11 @@ Public Class Additionaldetails
       ColCMB1.Items.Add("[Name]")
 
       If Not datass Is Nothing Then
-         If Not datass.Tables("DirectorDetails") Is Nothing Then
-            For Each dtRow As DataRow In datass.Tables("DirectorDetails").Rows
+         If Not datass.Tables("DirectorMast") Is Nothing Then
+            For Each dtRow As DataRow In datass.Tables("DirectorMast").Rows
                ' A non-blank F_Name wins over DirectorName; both are trimmed first, so a value of
                ' spaces counts as blank.
-               strCompName = IIf(toStr(dtRow("F_Name")).Trim.Length > 0, toStr(dtRow("F_Name")).Trim, toStr(dtRow("DirectorName")).Trim)
+               strCompName = IIf(toStr(dtRow("Name")).Trim.Length > 0, toStr(dtRow("Name")).Trim, toStr(dtRow("DIN")).Trim)
 
                ' Adds brackets only for a non-empty value, so a director without either name shows
                ' no empty "()".
@@ -124,12 +124,12 @@ Public Class Additionaldetails
 
                ' This text must match getDIRNAME and getDIRID exactly, because saved rows are
                ' shown and saved again by comparing these strings.
-               ColCMB1.Items.Add(GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) & strCompName)
+               ColCMB1.Items.Add(GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) & strCompName)
 
                ' Two directors with identical text both appear in the list, but the hashtable
                ' keeps the AvgCount of the first one only.
-               If Not ht.Contains(GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) & strCompName) Then
-                  ht.Add(GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) & strCompName, CheckNull(dtRow("AvgCount"), "Long"))
+               If Not ht.Contains(GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) & strCompName) Then
+                  ht.Add(GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) & strCompName, CheckNull(dtRow("DesignationID"), "Long"))
                End If
             Next
          End If
@@ -247,27 +247,27 @@ Public Class Additionaldetails
       ' index that Rows.Add has just created.
       Dim rowIndex As Integer = 0
       If Not datass Is Nothing Then
-         If Not datass.Tables("DirectorDetails") Is Nothing Then
+         If Not datass.Tables("DirectorMast") Is Nothing Then
 
-            For Each dr As DataRow In datass.Tables("DirectorDetails").Rows
+            For Each dr As DataRow In datass.Tables("DirectorMast").Rows
                grdKmpdetails.Rows.Add()
 
                grdKmpdetails.Rows(rowIndex).Cells(4).ReadOnly = True
                grdKmpdetails.Rows(rowIndex).Cells(5).ReadOnly = True
                grdKmpdetails.Rows(rowIndex).Cells(0).Value = False
 
-               grdKmpdetails.Rows(rowIndex).Cells(1).Value = GetFullName(CheckNull(dr("firstNamePanCardHolder"), "String"), CheckNull(dr("MiddleNamePanCardHolder"), "String"), CheckNull(dr("LastNamePanCardHolder"), "String"))
-               grdKmpdetails.Rows(rowIndex).Cells(2).Value = IIf(toStr(dr("F_Name")).Trim.Length > 0, toStr(dr("F_Name")).Trim, toStr(dr("DirectorName")).Trim)
+               grdKmpdetails.Rows(rowIndex).Cells(1).Value = GetFullName(CheckNull(dr("FName"), "String"), CheckNull(dr("MName"), "String"), CheckNull(dr("LName"), "String"))
+               grdKmpdetails.Rows(rowIndex).Cells(2).Value = IIf(toStr(dr("Name")).Trim.Length > 0, toStr(dr("Name")).Trim, toStr(dr("DIN")).Trim)
 
                ' The director's AvgCount is the key into "DirectorDesignation" that
                ' getDirectornameByID uses.
-               grdKmpdetails.Rows(rowIndex).Cells(3).Value = getDirectornameByID(CInt(Val(CheckNull(dr("AvgCount"), "Long"))))
+               grdKmpdetails.Rows(rowIndex).Cells(3).Value = getDirectornameByID(CInt(Val(CheckNull(dr("DesignationID"), "Long"))))
                grdKmpdetails.Rows(rowIndex).Cells(4).Value = ""
                grdKmpdetails.Rows(rowIndex).Cells(5).Value = ""
 
                ' The row's DirectorMasterId is kept as a string in Tag; both KMP binders match
                ' saved rows through it with Val.
-               grdKmpdetails.Rows(rowIndex).Tag = CheckNull(dr("DirectorMasterId"), "String")
+               grdKmpdetails.Rows(rowIndex).Tag = CheckNull(dr("ID"), "String")
                rowIndex = rowIndex + 1
             Next
 
@@ -427,14 +427,14 @@ Public Class Additionaldetails
    Private Function getDIRNAME(ByVal directorId As Integer) As String
       Dim strName As String = "Select"
       If Not datass Is Nothing Then
-         If Not datass.Tables("DirectorDetails") Is Nothing Then
+         If Not datass.Tables("DirectorMast") Is Nothing Then
             Dim strCompName As String
-            For Each dtRow As DataRow In datass.Tables("DirectorDetails").Select("Id=" & CStr(directorId))
-               strCompName = IIf(toStr(dtRow("F_Name")).Trim.Length > 0, toStr(dtRow("F_Name")).Trim, toStr(dtRow("DirectorName")).Trim)
+            For Each dtRow As DataRow In datass.Tables("DirectorMast").Select("Id=" & CStr(directorId))
+               strCompName = IIf(toStr(dtRow("Name")).Trim.Length > 0, toStr(dtRow("Name")).Trim, toStr(dtRow("DIN")).Trim)
                If strCompName.Length > 0 Then
                   strCompName = " (" & strCompName & ")"
                End If
-               strName = GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) & strCompName
+               strName = GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) & strCompName
             Next
          End If
       End If
@@ -448,9 +448,9 @@ Public Class Additionaldetails
    Private Function getDirectorDIRId(ByVal strName As String) As Long
       Dim lngId As Long = 0
       If Not datass Is Nothing Then
-         If Not datass.Tables("DirectorDetails") Is Nothing Then
-            For Each dtRow As DataRow In datass.Tables("DirectorDetails").Rows
-               If GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) = strName Then
+         If Not datass.Tables("DirectorMast") Is Nothing Then
+            For Each dtRow As DataRow In datass.Tables("DirectorMast").Rows
+               If GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) = strName Then
                   lngId = CheckNull(dtRow("Id"), "Long")
                End If
             Next
@@ -467,13 +467,13 @@ Public Class Additionaldetails
       Dim lngId As Long = 0
       Dim strCompName As String
       If Not datass Is Nothing Then
-         If Not datass.Tables("DirectorDetails") Is Nothing Then
-            For Each dtRow As DataRow In datass.Tables("DirectorDetails").Rows
-               strCompName = IIf(toStr(dtRow("F_Name")).Trim.Length > 0, toStr(dtRow("F_Name")).Trim, toStr(dtRow("DirectorName")).Trim)
+         If Not datass.Tables("DirectorMast") Is Nothing Then
+            For Each dtRow As DataRow In datass.Tables("DirectorMast").Rows
+               strCompName = IIf(toStr(dtRow("Name")).Trim.Length > 0, toStr(dtRow("Name")).Trim, toStr(dtRow("DIN")).Trim)
                If strCompName.Length > 0 Then
                   strCompName = " (" & strCompName & ")"
                End If
-               If GetFullName(CheckNull(dtRow("firstNamePanCardHolder"), "String"), CheckNull(dtRow("MiddleNamePanCardHolder"), "String"), CheckNull(dtRow("LastNamePanCardHolder"), "String")) & strCompName = strName Then
+               If GetFullName(CheckNull(dtRow("FName"), "String"), CheckNull(dtRow("MName"), "String"), CheckNull(dtRow("LName"), "String")) & strCompName = strName Then
                   lngId = CheckNull(dtRow("Id"), "Long")
                End If
             Next

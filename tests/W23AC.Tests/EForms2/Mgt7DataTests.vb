@@ -42,5 +42,21 @@ Namespace EForms2
             Assert.Equal("11002001", CStr(again.Range("D25").Value))
             Assert.Equal("Ram", CStr(again.Range("L25").Value))
         End Sub
+        <Fact>
+        Public Sub AdditionalDetailsListsTheSavedDirectorsAndAcceptsOneChosen()
+            Rows("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Ravi', 'Kumar')")
+            Dim f As New Additionaldetails
+            f.Sendoption()
+            Open(f)
+            Pump(1500)
+            Dim grid = Field(Of DataGridView)(f, "gdv_additionaldetails")
+            Dim names = DirectCast(grid.Columns(0), DataGridViewComboBoxColumn).Items
+            Assert.Contains("Ravi Kumar (01234567)", names.Cast(Of Object).Select(Function(o) CStr(o)))
+            Assert.Equal("Ravi Kumar", CStr(Field(Of DataGridView)(f, "grdKmpdetails").Rows(0).Cells(1).Value))
+            grid.Rows(grid.Rows.Add()).Cells(0).Value = "Ravi Kumar (01234567)"
+            Field(Of Button)(f, "btnSave").PerformClick()
+            Pump()
+            Assert.DoesNotContain(m_Closed, Function(m) m.Contains("Please select director name."))
+        End Sub
     End Class
 End Namespace
