@@ -23,8 +23,9 @@ Partial Class FormINC29Capitalstruct
     Private Function GetJenisPerusahaan() As Object
         Return Nothing
     End Function
-    Private JENIS_PERUSAHAAN_A As Object
-    Private JENIS_PERUSAHAAN_B As Object
+    ' The two kinds of company whose capital (A) or shares not issued (B) have a limit.
+    Private Const JENIS_PERUSAHAAN_A As String = "A"
+    Private Const JENIS_PERUSAHAAN_B As String = "B"
     Private LabelBanyaknyaSaham As Object
     Private LabelBentukAset As Object
     Private LabelJumlahModal As Object
@@ -42,17 +43,18 @@ Partial Class FormINC29Capitalstruct
     Private LabelTotalModal As Object
     Private LabelTotalPenyertaan As Object
     Private LabelvolumeSahamtidakditerbitkan As Object
-    Private MSG_BENTUK_ASET_MELEBIHI As Object
-    Private MSG_MODAL_DISETOR_MELEBIHI As Object
-    Private MSG_MODAL_KOSONG As Object
-    Private MSG_MODAL_MELEBIHI As Object
-    Private MSG_MODAL_MELEBIHI_BATAS As Object
-    Private MSG_SAHAM_DIPERDAGANGKAN_KOSONG As Object
-    Private MSG_SAHAM_DIPERDAGANGKAN_MELEBIHI As Object
-    Private MSG_SAHAM_DISETOR_MELEBIHI As Object
-    Private MSG_SAHAM_MELEBIHI As Object
-    Private MSG_SAHAM_MELEBIHI_BATAS As Object
-    Private MSG_SIMPAN_DATA As Object
+    ' The messages of CheckMod's checks and of a save that succeeded.
+    Private Const MSG_BENTUK_ASET_MELEBIHI As String = "Shares paid up in the form of assets should not exceed the shares not issued."
+    Private Const MSG_MODAL_DISETOR_MELEBIHI As String = "Participation amount paid up should not exceed the capital paid up."
+    Private Const MSG_MODAL_KOSONG As String = "Please enter the capital."
+    Private Const MSG_MODAL_MELEBIHI As String = "Participation amount should not exceed the capital amount."
+    Private Const MSG_MODAL_MELEBIHI_BATAS As String = "Capital exceeds the limit for this kind of company."
+    Private Const MSG_SAHAM_DIPERDAGANGKAN_KOSONG As String = "Please enter the shares traded."
+    Private Const MSG_SAHAM_DIPERDAGANGKAN_MELEBIHI As String = "Value should not exceed the shares traded."
+    Private Const MSG_SAHAM_DISETOR_MELEBIHI As String = "Participation shares paid up should not exceed the shares paid up."
+    Private Const MSG_SAHAM_MELEBIHI As String = "Participation shares should not exceed the number of shares."
+    Private Const MSG_SAHAM_MELEBIHI_BATAS As String = "Shares not issued exceed the limit for this kind of company."
+    Private Const MSG_SIMPAN_DATA As String = "Record saved successfully."
     Friend NotInheritable Class NCSbmain
         Public Shared Action As Object
     End Class
@@ -67,7 +69,12 @@ Partial Class FormINC29Capitalstruct
     Friend WithEvents WebTextBox3 As New WebControl.WebTextBox
     Friend WithEvents WebTextBox7 As New WebControl.WebTextBox
     Friend WithEvents WebTextBox8 As New WebControl.WebTextBox
-    Private _initiator As Object
+    ' The company worked on, for which Insert29 saves.
+    Private ReadOnly Property _initiator As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Sub rnq()
     End Sub
     Private Sub rnu()
@@ -83,9 +90,9 @@ Partial Class FormINC29Capitalstruct
     End Sub
 End Class
 Partial Class FormINC29Capitalstruct
-    ' The save is also run directly, not only as the worker's DoWork.
+    ' The save step SimpanData runs before Insert29: it stages every box at once.
     Private Sub SaveForm_INC()
-        SaveForm_INC(Nothing, Nothing)
+        SaveData()
     End Sub
 End Class
 Partial Class FormINC29Capitalstruct

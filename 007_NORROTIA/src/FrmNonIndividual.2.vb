@@ -163,10 +163,10 @@ Partial Public Class FrmNonIndividual
         Return strCode
     End Function
     ''' <summary>
-    ''' This handler runs on every change to the nominee category selection. It builds and saves one
-    ''' complete subscriber record.
+    ''' This handler runs on every change to the nominee category selection and on Add Subscriber.
+    ''' It builds and saves one complete subscriber record for the company worked on.
     ''' </summary>
-    Private Sub btnCreate_Click() Handles cmbNomineeCategory.SelectedIndexChanged
+    Private Sub btnCreate_Click() Handles cmbNomineeCategory.SelectedIndexChanged, btnAddSubscriber.Click
         objBrasaTiaException = BrasatiaException.BrasatiaException.getNewObject
         objsubScriber = New FormNoINC_BLL
 
@@ -265,7 +265,7 @@ Partial Public Class FrmNonIndividual
 
         ' Insertsub returns True on success. On failure the error details come back through
         ' objBrasaTiaException, which was created fresh at the start of this handler.
-        If (objSubscriber.Insertsub(WebCommon.SubscriberID, objBrasaTiaException)) Then
+        If (objSubscriber.Insertsub(CLSCompny.c_CompId, objBrasaTiaException)) Then
             ' The subscriber table is reloaded before the list is refreshed and the inputs are
             ' cleared, so the new record appears in the refreshed list.
             FrmNonIndividual_Load()

@@ -118,7 +118,7 @@ Partial Public Class FrmNonIndividual
         ' On success, the form is cleared, the subscriber list is reloaded and field enabling is
         ' reset before the confirmation appears. On failure, the entered values stay on screen and
         ' webtexc.DatabaseError is shown instead.
-        If BllAuth.Updatesub(MessageSystem, webtexc) Then
+        If BllAuth.Updatesub(CLSCompny.c_CompId, webtexc) Then
             ClearControls()
             ' Reloaded after clearing, so the list reflects the record just saved.
             GetSubscriberList()
@@ -254,7 +254,7 @@ Partial Public Class FrmNonIndividual
     ''' calls NonIndUpdate, and any other value calls SaveNomination. For example, after a
     ''' subscriber with id 12 is loaded, SaveNomination runs.
     ''' </summary>
-    Private Sub AutherizeUpdate(ByVal e As System.Object, ByVal i As System.EventArgs) Handles cmdUpdateAuth.Click
+    Private Sub AutherizeUpdate(ByVal e As System.Object, ByVal i As System.EventArgs) Handles cmdUpdateAuth.Click, btnSave.Click
         If Validation() Then
             If (NominarID = 0) Then
                 NonIndUpdate()

@@ -65,5 +65,27 @@ Namespace EForms2
             Pump()
             Assert.Single(m_Closed)
         End Sub
+        <Fact>
+        Public Sub CapitalStructureCheckAsksForTheCapital()
+            Dim f As New FormINC29Capitalstruct
+            f.SendOption()
+            Open(f)
+            Member(Of Button)(f, "ButtonSimpan").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please enter the capital."))
+        End Sub
+        <Fact>
+        Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
+            Dim f As New FrmNonIndividual
+            f.Sendoption()
+            Open(f)
+            Member(Of TextBox)(f, "TxtBodyCorporateName").Text = "Beta Ltd"
+            Member(Of Button)(f, "btnAddSubscriber").PerformClick()
+            Pump()
+            Assert.Equal("Beta Ltd", CStr(Rows("SELECT bodycorporate FROM Tbl_Subscriber").Rows(0)(0)))
+            Member(Of Button)(f, "btnSave").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
+        End Sub
     End Class
 End Namespace
