@@ -121,7 +121,7 @@ Public Class Form_SH10_DALC
                 ' Any failure leaves the loop with Failed, so Success at this point means every
                 ' record processed was saved, and the batch is committed.
                 connection.Commit()
-                Insert = True
+                Insert = 1 ' success is a count above 0 (True would read as -1)
             Else
                 connection.RollBack()
                 Insert = False

@@ -118,7 +118,7 @@ Public Class Form_SH3_DALC
                 ' Success here means every processed record affected a row, because each failure
                 ' exits the loop with Failed.
                 connection.Commit()
-                Insert = True
+                Insert = 1 ' success is a count above 0 (True would read as -1)
             Else
                 connection.RollBack()
                 Insert = False
@@ -153,7 +153,7 @@ Public Class Form_SH3_DALC
                 ' GetDataSet receives the full SELECT as its where entry and Month as the order
                 ' column.
                 listWhere.Add(sql)
-                listOrderBy.Add("Month")
+                listOrderBy.Add("T")
 
                 cmd.CommandType = CommandType.Text
                 ds = connection.GetDataSet(cmd, listWhere, listOrderBy)

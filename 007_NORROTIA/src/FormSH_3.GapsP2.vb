@@ -2,6 +2,11 @@
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 Partial Public Class FormSH_3
-    Private Const _isServer As String = ""
+    ' Every BLL call passes it where the company id goes: the company worked on.
+    Private ReadOnly Property _isServer As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Private Const _accountof As String = ""
 End Class

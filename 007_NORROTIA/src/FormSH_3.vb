@@ -108,6 +108,7 @@ Public Class FormSH_3
     ''' </summary>
     Private Sub InsertGridData()
         For i As Integer = 0 To grd__reg_FormSH2.RowCount - 1
+            If grd__reg_FormSH2.Rows(i).IsNewRow Then Continue For
             ' Cell 0 is the row key; a row without one is sent with Id 0.
             Data_From_SH3_BLL.Data_From_SH3.Id = CLng(NullToValue(grd__reg_FormSH2.Rows(i).Cells(0).Value, "0"))
             Data_From_SH3_BLL.Data_From_SH3.RefernceEntry = CStr(NullToValue(grd__reg_FormSH2.Rows(i).Cells(1).Value, ""))
@@ -417,7 +418,9 @@ Public Class FormSH_3
     ''' by InsertGridData and by the delete item, so any row added after a load replaces the loaded
     ''' keys with positions.
     ''' </summary>
-    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles grd__reg_FormSH2.RowsAdded
+    ' Not joined to RowsAdded: cell 0 holds each row's stored Id (LoadGrid fills it, InsertGridData
+    ' saves by it), so numbering it would turn new rows into updates of other rows.
+    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
         Dim I As Integer = 1
         For Each row As DataGridViewRow In grd__reg_FormSH2.Rows
             row.Cells(0).Value = I
@@ -606,6 +609,7 @@ Public Class FormSH_3
         Dim date1, date2, date3, date4, date5, date6 As Date
         Checkvisble = True
         For i As Integer = 0 To grd__reg_FormSH2.RowCount - 1
+            If grd__reg_FormSH2.Rows(i).IsNewRow Then Continue For
             If NullToValue(grd__reg_FormSH2.Rows(i).Cells(1).Value, "").Trim.Length = 0 Then
                 Dim result As DialogResult = MessageBox.Show("قم بادخال المساهم الاصلي  " & "  ", _accountof, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 grd__reg_FormSH2.Focus()

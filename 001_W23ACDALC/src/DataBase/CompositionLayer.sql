@@ -3261,10 +3261,6 @@ CREATE TABLE [SH_10] (
   [Month] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [SH_3] (
-  [Id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [Share_Allotment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ShareBoardMeetingId] INT DEFAULT 0,
@@ -5122,3 +5118,6 @@ CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
 -- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
 -- names and the issue date as the period's InvoiceDate.
 CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];
+-- The SH-3 register saves into the entity's table Tbl_SHReg3, its list reads the rows as SH_3 under
+-- the names below (Month: the issue date the period is chosen by).
+CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Houlde_Name], [Allottee_Name] AS [jmoha], [Status_of_the_Allottee] AS [groupcompanyname], [Date_Passing_Board_Resolustion] AS [MorageTerm], [Date_SpeciaL_Resolustion] AS [MorageTermAfter], [Issue_Date] AS [DateFinal], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [Nom_shre], [Certificate_Number] AS [NoorderH], [Face_Value] AS [FaceV], [Price_of_Share] AS [PriceV], [Amount_Paid_up] AS [AmtUn], [Amount_Received_in_Cash] AS [AmtCash], [Amount_Received_other_than_Cash] AS [OtherCash], [Lock_In_Period] AS [LocPeriod], [Date_of_Expiry_Lock_In_Period] AS [impoExp], [ReMarks] AS [remarkby], [Date_of_Joining] AS [lastpriceentry], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [basicevoution], [Basis_of_Valuation] AS [organization], [Name_of_the_Valuer] AS [Coment], [Issue_Date] AS [Month] FROM [Tbl_SHReg3];

@@ -18,6 +18,7 @@ Namespace Registers
         Protected ReadOnly UnderTest As New List(Of Form)
 
         Protected Sub New()
+            m_Closer.Start()
             Folder = Path.Combine(Path.GetTempPath(), "Registers_" & Guid.NewGuid().ToString("N"))
             Directory.CreateDirectory(Path.Combine(Folder, "DataBase"))
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
@@ -34,7 +35,6 @@ Namespace Registers
             bll.AddCorporateofficeAdd()
             Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
             CLSCompny.c_CompId = 1
-            m_Closer.Start()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

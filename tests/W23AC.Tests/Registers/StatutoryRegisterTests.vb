@@ -120,5 +120,31 @@ Namespace Registers
             Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
             Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
+        <Fact>
+        Public Sub SweatEquityRegisterSavesAndListsARowAndStillAsksForTheShareholder()
+            Dim frm = Open(New FormSH_3)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "Group A"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM Tbl_SHReg3").Rows.Count)
+            row.Cells(1).Value = "N Das"
+            row.Cells(5).Value = New Date(2026, 8, 1)
+            row.Cells(6).Value = New Date(2026, 8, 15)
+            row.Cells(7).Value = New Date(2026, 9, 1)
+            For Each c In {8, 9, 10, 11, 12, 13, 16, 18, 19, 21}
+                If row.Cells(c).Value Is Nothing Then row.Cells(c).Value = If(c = 16 OrElse c = 18, CObj(New Date(2027, 9, 1)), "1")
+            Next
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM Tbl_SHReg3")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(20260901L, CLng(saved.Rows(0)("Issue_Date")))
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
+        End Sub
     End Class
 End Namespace
