@@ -133,7 +133,7 @@ Public Class MBP_3_DALC
                     sqlcmd = sqlcmd + " where (symd between " & DateFrom & " and " & DateTO & ")"
                 End If
                 alist.Add(sqlcmd)
-                Dim id2 As Integer = tList.Add(DatabaseSetup.tbRegister_mbp_3)
+                Dim id2 As Integer = tList.Add("RegisterMBP_3")
 
                 FreeFlow_Cmd.CommandType = CommandType.Text
                 ds = con.GetDataSet(FreeFlow_Cmd, alist, tList)

@@ -154,6 +154,9 @@ Partial Class RegisterMBP_3
         Me.grd__reg_FormCHG4.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.grd__reg_FormCHG4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.grd__reg_FormCHG4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.CmbAuditorName, Me.Column11, Me.Column5, Me.Column6, Me.Column7, Me.Column18, Me.btn_DetallsAuditors, Me.Column15, Me.Column4, Me.Column3, Me.Column8, Me.Column9, Me.Column10, Me.Column12, Me.Column13, Me.Column14, Me.Column16, Me.Column17})
+        ' Cells 20 (the remark, kept in its Tag) and 21 (the button that shows it), which the code reads.
+        Me.grd__reg_FormCHG4.Columns.Add(New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "Column20", .Visible = False})
+        Me.grd__reg_FormCHG4.Columns.Add(New System.Windows.Forms.DataGridViewButtonColumn With {.Name = "Column21", .HeaderText = "Remarks"})
         Me.grd__reg_FormCHG4.DataColumns = Nothing
         Me.grd__reg_FormCHG4.DataColumnsTable = Nothing
         Me.grd__reg_FormCHG4.DataConnection = Nothing

@@ -118,6 +118,7 @@ Public Class RegisterMBP_3
     Private Sub Insert()
         Dim i As Integer
         For i = 0 To Me.grd__reg_FormCHG4.RowCount - 1
+            If Me.grd__reg_FormCHG4.Rows(i).IsNewRow Then Continue For
             ' Cell 0 holds whatever RowsAdded or CreateTreeData last wrote there.
             _RegisterMBP_2.Data_MBP_3.Id = CLng(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(0).Value, "Integer"))
 

@@ -146,5 +146,23 @@ Namespace Registers
             Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
             Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
+        <Fact>
+        Public Sub InvestmentsRegisterSavesARowWithACalendarDateAndListsIt()
+            Dim frm = Open(New RegisterMBP_3)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "1"
+            row.Cells(2).Value = "Beta Ltd"
+            row.Cells(3).Value = New Date(2026, 10, 1)
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_3")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(20261001L, CLng(saved.Rows(0)("DateResoulation")))
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+        End Sub
     End Class
 End Namespace
