@@ -84,9 +84,9 @@ Public Class fmAdddetail
         Dim _indexed As Integer = Me.cmb_CategoryOfShare.Items.Add("ทั้งหมด")
         cmb_CategoryOfShare.ItemData.Add("0")
         If _ds_trnsfshear IsNot Nothing Then
-            If _ds_trnsfshear.Tables("tblAuthorized_Captal") IsNot Nothing Then
-                For Each _dr As DataRow In _ds_trnsfshear.Tables("tblAuthorized_Captal").Rows
-                    Dim _indexed2 As Integer = Me.cmb_CategoryOfShare.Items.Add(DecryptData(_dr("Amount")))
+            If _ds_trnsfshear.Tables("WEBTB_Issued_Capital_Master") IsNot Nothing Then
+                For Each _dr As DataRow In _ds_trnsfshear.Tables("WEBTB_Issued_Capital_Master").Rows
+                    Dim _indexed2 As Integer = Me.cmb_CategoryOfShare.Items.Add(DecryptData(_dr("shrclassname")))
                     Me.cmb_CategoryOfShare.ItemData.Add(_dr("Id"))
                 Next
 
@@ -372,8 +372,8 @@ Public Class fmAdddetail
     Private Function _getnamecompany(ByVal e As Integer) As String
         _getnamecompany = ""
         If _ds_trnsfshear IsNot Nothing Then
-            If _ds_trnsfshear.Tables("tblAuthorized_Captal") IsNot Nothing Then
-                Dim _dr() As DataRow = _ds_trnsfshear.Tables("tblAuthorized_Captal").Select("Id=" & e)
+            If _ds_trnsfshear.Tables("WEBTB_Issued_Capital_Master") IsNot Nothing Then
+                Dim _dr() As DataRow = _ds_trnsfshear.Tables("WEBTB_Issued_Capital_Master").Select("Id=" & e)
                 If _dr.Length > 0 Then
                     Return DecryptData(_dr(0)("Amount"), "String")
                 End If
