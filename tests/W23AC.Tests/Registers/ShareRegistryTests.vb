@@ -92,5 +92,42 @@ Namespace Registers
             Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
             Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
         End Sub
+        <Fact>
+        Public Sub AllotmentLauncherFindsNoMeetingAndTheNewAllotmentScreenOpens()
+            Assert.False(New W23ACBLL.ShareBoardMeeting_MBP1_BLL().IsDataExist(1, BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Assert.True(frm.Visible)
+        End Sub
+
+        <Fact>
+        Public Sub SharePaymentDetailOpensOnce()
+            Dim frm = Open(New frm_SharePaymentDetail)
+            Dim count As Integer = frm.Controls.Count
+            frm.Sendoption(CommonConstants.sharepayupdate, 0)
+            frm.Show()
+            Pump()
+            frm.Refresh()
+            Pump()
+            Assert.Equal(count, frm.Controls.Count)
+        End Sub
+
+        <Fact>
+        Public Sub TransferLauncherReadsTheCompanysTransfersAndAddDetailListsTheShareClasses()
+            Dim ds As DataSet = New W23ACBLL.Transfershare_BLL().Getformdata(1)
+            Assert.Equal(0, ds.Tables("Applicantmasterid").Rows.Count)
+            SaveShareClass("Equity A")
+            Dim frm = Open(New fmAdddetail)
+            frm.Show()
+            Dim combo = Field(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            For i As Integer = 1 To 40
+                Pump()
+                If combo.Items.Count > 1 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        End Sub
     End Class
 End Namespace
