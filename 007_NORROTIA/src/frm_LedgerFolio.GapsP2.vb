@@ -1,6 +1,8 @@
 ' Members that frm_LedgerFolio uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' hides behind names: plain stand-ins holding an empty value (0, "" or False). The share-class list's
+' table, its name and key columns and its key filter (AuthTable .. AuthCapitSelectQuery) are the names
+' AuthCapital_BLL.GetDataList returns.
 Partial Public Class frm_LedgerFolio
     Private Const AllotTable As String = ""
     Private Const AuthCapitalMasIdQuery As String = ""
@@ -30,7 +32,7 @@ Partial Public Class frm_LedgerFolio
     Private Const StringType As String = ""
     Private Const GvColNo5 As Integer = 4
     Private Const DistinctiveNoFieldName As String = ""
-    Private Const IdFieldName As String = ""
+    Private Const IdFieldName As String = "Id"
     Private Const GvColNo8 As Integer = 7
     Private Const TransferCertificIdFieldName As String = ""
     Private Const ShareAllotmentIDFieldName As String = ""
@@ -64,12 +66,12 @@ Partial Public Class frm_LedgerFolio
     Private Const Delete_SharePreExistsDetails As String = ""
     Private Const DeleteRecordQuery As String = ""
     Private Const SelectText As String = ""
-    Private Const AuthTable As String = ""
-    Private Const CategoryOfShareFieldName As String = ""
+    Private Const AuthTable As String = "WEBTB_Issued_Capital_Master"
+    Private Const CategoryOfShareFieldName As String = "shrclassname"
     Private Const EditMode As Integer = 3
     Private Const ViewMode As Integer = 4
     Private Const DeleteMode As Integer = 5
-    Private Const AuthCapitSelectQuery As String = ""
+    Private Const AuthCapitSelectQuery As String = "Id="
     Private Const AuthCapitFlagQuery As String = ""
     Private Const AuthcapilmasFieldName As String = ""
     Private Const AllotSortOrder As String = ""

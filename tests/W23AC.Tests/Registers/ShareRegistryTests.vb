@@ -129,5 +129,14 @@ Namespace Registers
             Next
             Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
         End Sub
+        <Fact>
+        Public Sub LedgerFolioListsTheShareClasses()
+            SaveShareClass("Equity A")
+            Dim frm = Open(New frm_LedgerFolio)
+            frm.Sendoption("Update", 0)
+            frm.Show()
+            Dim combo = Member(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        End Sub
     End Class
 End Namespace
