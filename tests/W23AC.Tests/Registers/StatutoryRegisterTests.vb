@@ -164,5 +164,24 @@ Namespace Registers
             Assert.Equal(20261001L, CLng(saved.Rows(0)("DateResoulation")))
             Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
         End Sub
+        <Fact>
+        Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
+            Dim sh10 = Open(New FormSH_10)
+            sh10.sendoption(0, 0)
+            sh10.Show()
+            Dim grid = Field(Of DataGridView)(sh10, "grd_Register")
+            Assert.True(grid.Columns.Contains("Folionumber"))
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells("Folionumber").Value = "F-1"
+            row.Cells("Dateofpassing").Value = New Date(2026, 3, 1)
+            ' The save reaches the register's BLL; its table and column names are hidden values, so
+            ' nothing is stored here.
+            Field(Of Button)(sh10, "btn_save").PerformClick()
+            Assert.Single(Messages)
+            Dim kmp = Open(New FormRegister)
+            kmp.sendoption("")
+            kmp.Show()
+            Assert.True(Field(Of DataGridView)(kmp, "grd_Register").Columns.Contains("NameComapny"))
+        End Sub
     End Class
 End Namespace
