@@ -183,5 +183,19 @@ Namespace Registers
             kmp.Show()
             Assert.True(Field(Of DataGridView)(kmp, "grd_Register").Columns.Contains("NameComapny"))
         End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterMarksAnIssueBeforeTheOriginalShareDateAndSavesNothing()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "F-8"
+            row.Cells(4).Value = New Date(2026, 5, 2)
+            row.Cells(6).Value = "10-Jun-2026"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal(Drawing.Color.Red, row.Cells(4).Style.BackColor)
+            Assert.Equal(0, Rows("SELECT * FROM Form_SH2").Rows.Count)
+        End Sub
     End Class
 End Namespace
