@@ -197,5 +197,36 @@ Namespace Registers
             Assert.Equal(Drawing.Color.Red, row.Cells(4).Style.BackColor)
             Assert.Equal(0, Rows("SELECT * FROM Form_SH2").Rows.Count)
         End Sub
+        ' Each Excel layout opens the workbook shipped beside the program (the runner's folder here)
+        ' in its document control.
+        <Theory>
+        <InlineData("FrmCHGExcel")>
+        <InlineData("FormSH_6_Excel")>
+        <InlineData("FormSH_3Excel")>
+        <InlineData("FrmMBP_3Excel")>
+        <InlineData("RegisterKmp_Ex")>
+        <InlineData("Frm_MBPExcel1")>
+        <InlineData("FormSHEX_10")>
+        Public Sub ExcelLayoutsOpenTheirShippedWorkbook(ByVal name As String)
+            Dim shipped = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*").ToList()
+            shipped.Add(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"))
+            For Each f In shipped
+                Dim t = f.Replace(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar), Application.StartupPath)
+                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(t))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
+            If name = "RegisterKmp_Ex" Then CObj(frm).sendoption("") Else CObj(frm).sendoption(0, 0)
+            frm.Show()
+            For i = 1 To 20
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Assert.Contains(AllControls(frm), Function(c) c.GetType().Name = "AxFramerControl" AndAlso CObj(c).ActiveDocument IsNot Nothing)
+        End Sub
+
+        Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+            Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+        End Function
     End Class
 End Namespace
