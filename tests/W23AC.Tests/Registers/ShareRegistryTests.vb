@@ -118,6 +118,12 @@ Namespace Registers
         Public Sub TransferLauncherReadsTheCompanysTransfersAndAddDetailListsTheShareClasses()
             Dim ds As DataSet = New W23ACBLL.Transfershare_BLL().Getformdata(1)
             Assert.Equal(0, ds.Tables("Applicantmasterid").Rows.Count)
+            ' With no transfer yet, the launcher opens the transfer details screen.
+            Dim details = Open(New Frm_Transdetails)
+            details.Sendoption(0, 1)
+            details.Show()
+            Pump()
+            Assert.True(details.Visible)
             SaveShareClass("Equity A")
             Dim frm = Open(New fmAdddetail)
             frm.Show()
