@@ -47,7 +47,7 @@ Namespace Registers
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer Then
+                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing Then
                     Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
                     f.Close()
                 End If

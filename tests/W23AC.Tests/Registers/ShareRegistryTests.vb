@@ -91,6 +91,17 @@ Namespace Registers
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
             Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+            ' With data, the launcher's chooser opens; its New button opens the editor in the main window.
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            Dim chooser = Open(New frm_ShareApplicationMaster_NewOrUpdate)
+            chooser.Sendoption(CommonConstants.appformUpdate)
+            chooser.Show()
+            Member(Of Button)(chooser, "btn_New").PerformClick()
+            Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frm_ShareApplicationMaster AndAlso f.MdiParent Is main)
+            gg_MdiMain = Nothing
         End Sub
         <Fact>
         Public Sub AllotmentLauncherFindsNoMeetingAndTheNewAllotmentScreenOpens()
