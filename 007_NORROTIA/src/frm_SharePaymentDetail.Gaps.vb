@@ -199,7 +199,11 @@ Partial Class frm_SharePaymentDetail
     Friend NotInheritable Class S_ApproveCapital
         Public Const ShareAllotmentId As String = ""
     End Class
+    ' Fills the payment BLL InsertPayment saves from the ticked rows of the next-payment grid
+    ' (UpdateEventSaveAS_NextPayment copies them into oAltS_NextPayment_BLL).
     Friend Sub setAdvanceData()
+        oAltS_NextPayment_BLL = sm_BLD_Advance
+        UpdateEventSaveAS_NextPayment()
     End Sub
     Friend Sub SetDatasetAdvance()
     End Sub
@@ -216,7 +220,12 @@ Partial Class frm_SharePaymentDetail
     Friend sharealotobject As Dictionary(Of Integer, Integer)
     Friend Sub ShowTabPage(ByVal arg1 As Object)
     End Sub
-    Friend sm_CoopId As Object
+    ' The payment is saved for the company worked on.
+    Friend ReadOnly Property sm_CoopId As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Friend Const TABLE_LIST_OF_ALTERNATIVE As String = "LIST_OF_ALTERNATIVE"
     Friend Const TBLRCPT3 As String = ""
     Friend TBLRCPT3_amount As Object
