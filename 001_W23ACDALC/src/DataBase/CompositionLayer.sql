@@ -3262,10 +3262,6 @@ CREATE TABLE [SH_10] (
   [Month] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [SH_3] (
-  [Id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [Share_Allotment] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [ShareBoardMeetingId] INT DEFAULT 0,
@@ -5204,3 +5200,6 @@ CREATE VIEW [pfxinfo] AS SELECT CertInfo.SerialNo AS CinID, CertInfo.Name AS [Co
   CertInfo.IssuerName AS CERTDEPT, CertInfo.CertPwd AS DESCR, CertData.Id AS [Certificate Name],
   '' AS Description, CertData.Id AS FIRMID, CertData.Id AS CERTID, 0 AS VALIDITYHOURS, CertInfo.Id AS CERTENTITYID
   FROM CertData INNER JOIN CertInfo ON CertInfo.CertID = CertData.Id;
+-- The SH-3 register saves into the entity's table Tbl_SHReg3, its list reads the rows as SH_3 under
+-- the names below (Month: the issue date the period is chosen by).
+CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Houlde_Name], [Allottee_Name] AS [jmoha], [Status_of_the_Allottee] AS [groupcompanyname], [Date_Passing_Board_Resolustion] AS [MorageTerm], [Date_SpeciaL_Resolustion] AS [MorageTermAfter], [Issue_Date] AS [DateFinal], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [Nom_shre], [Certificate_Number] AS [NoorderH], [Face_Value] AS [FaceV], [Price_of_Share] AS [PriceV], [Amount_Paid_up] AS [AmtUn], [Amount_Received_in_Cash] AS [AmtCash], [Amount_Received_other_than_Cash] AS [OtherCash], [Lock_In_Period] AS [LocPeriod], [Date_of_Expiry_Lock_In_Period] AS [impoExp], [ReMarks] AS [remarkby], [Date_of_Joining] AS [lastpriceentry], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [basicevoution], [Basis_of_Valuation] AS [organization], [Name_of_the_Valuer] AS [Coment], [Issue_Date] AS [Month] FROM [Tbl_SHReg3];

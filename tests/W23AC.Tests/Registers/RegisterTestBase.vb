@@ -18,6 +18,7 @@ Namespace Registers
         Protected ReadOnly UnderTest As New List(Of Form)
 
         Protected Sub New()
+            m_Closer.Start()
             Folder = Path.Combine(Path.GetTempPath(), "Registers_" & Guid.NewGuid().ToString("N"))
             Directory.CreateDirectory(Path.Combine(Folder, "DataBase"))
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
@@ -34,7 +35,6 @@ Namespace Registers
             bll.AddCorporateofficeAdd()
             Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
             CLSCompny.c_CompId = 1
-            m_Closer.Start()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -47,7 +47,7 @@ Namespace Registers
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer Then
+                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing Then
                     Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
                     f.Close()
                 End If

@@ -91,6 +91,69 @@ Namespace Registers
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
             Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
+            ' With data, the launcher's chooser opens; its New button opens the editor in the main window.
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            Dim chooser = Open(New frm_ShareApplicationMaster_NewOrUpdate)
+            chooser.Sendoption(CommonConstants.appformUpdate)
+            chooser.Show()
+            Member(Of Button)(chooser, "btn_New").PerformClick()
+            Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frm_ShareApplicationMaster AndAlso f.MdiParent Is main)
+            gg_MdiMain = Nothing
+        End Sub
+        <Fact>
+        Public Sub AllotmentLauncherFindsNoMeetingAndTheNewAllotmentScreenOpens()
+            Assert.False(New W23ACBLL.ShareBoardMeeting_MBP1_BLL().IsDataExist(1, BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Assert.True(frm.Visible)
+        End Sub
+
+        <Fact>
+        Public Sub SharePaymentDetailOpensOnce()
+            Dim frm = Open(New frm_SharePaymentDetail)
+            Dim count As Integer = frm.Controls.Count
+            frm.Sendoption(CommonConstants.sharepayupdate, 0)
+            frm.Show()
+            Pump()
+            frm.Refresh()
+            Pump()
+            Assert.Equal(count, frm.Controls.Count)
+        End Sub
+
+        <Fact>
+        Public Sub TransferLauncherReadsTheCompanysTransfersAndAddDetailListsTheShareClasses()
+            Dim ds As DataSet = New W23ACBLL.Transfershare_BLL().Getformdata(1)
+            Assert.Equal(0, ds.Tables("Applicantmasterid").Rows.Count)
+            ' With no transfer yet, the launcher opens the transfer details screen.
+            Dim details = Open(New Frm_Transdetails)
+            details.Sendoption(0, 1)
+            details.Show()
+            Pump()
+            Assert.True(details.Visible)
+            SaveShareClass("Equity A")
+            Dim frm = Open(New fmAdddetail)
+            frm.Show()
+            Dim combo = Field(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            For i As Integer = 1 To 40
+                Pump()
+                If combo.Items.Count > 1 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+        End Sub
+        <Fact>
+        Public Sub LedgerFolioListsTheShareClasses()
+            SaveShareClass("Equity A")
+            Dim frm = Open(New frm_LedgerFolio)
+            frm.Sendoption("Update", 0)
+            frm.Show()
+            Dim combo = Member(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
         End Sub
     End Class
 End Namespace

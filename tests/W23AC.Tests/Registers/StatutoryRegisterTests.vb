@@ -120,5 +120,113 @@ Namespace Registers
             Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
             Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
+        <Fact>
+        Public Sub SweatEquityRegisterSavesAndListsARowAndStillAsksForTheShareholder()
+            Dim frm = Open(New FormSH_3)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "Group A"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal(0, Rows("SELECT * FROM Tbl_SHReg3").Rows.Count)
+            row.Cells(1).Value = "N Das"
+            row.Cells(5).Value = New Date(2026, 8, 1)
+            row.Cells(6).Value = New Date(2026, 8, 15)
+            row.Cells(7).Value = New Date(2026, 9, 1)
+            For Each c In {8, 9, 10, 11, 12, 13, 16, 18, 19, 21}
+                If row.Cells(c).Value Is Nothing Then row.Cells(c).Value = If(c = 16 OrElse c = 18, CObj(New Date(2027, 9, 1)), "1")
+            Next
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM Tbl_SHReg3")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(20260901L, CLng(saved.Rows(0)("Issue_Date")))
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
+        End Sub
+        <Fact>
+        Public Sub InvestmentsRegisterSavesARowWithACalendarDateAndListsIt()
+            Dim frm = Open(New RegisterMBP_3)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "1"
+            row.Cells(2).Value = "Beta Ltd"
+            row.Cells(3).Value = New Date(2026, 10, 1)
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_3")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(20261001L, CLng(saved.Rows(0)("DateResoulation")))
+            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+        End Sub
+        <Fact>
+        Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
+            Dim sh10 = Open(New FormSH_10)
+            sh10.sendoption(0, 0)
+            sh10.Show()
+            Dim grid = Field(Of DataGridView)(sh10, "grd_Register")
+            Assert.True(grid.Columns.Contains("Folionumber"))
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells("Folionumber").Value = "F-1"
+            row.Cells("Dateofpassing").Value = New Date(2026, 3, 1)
+            ' The save reaches the register's BLL; its table and column names are hidden values, so
+            ' nothing is stored here.
+            Field(Of Button)(sh10, "btn_save").PerformClick()
+            Assert.Single(Messages)
+            Dim kmp = Open(New FormRegister)
+            kmp.sendoption("")
+            kmp.Show()
+            Assert.True(Field(Of DataGridView)(kmp, "grd_Register").Columns.Contains("NameComapny"))
+        End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterMarksAnIssueBeforeTheOriginalShareDateAndSavesNothing()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(2).Value = "F-8"
+            row.Cells(4).Value = New Date(2026, 5, 2)
+            row.Cells(6).Value = "10-Jun-2026"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal(Drawing.Color.Red, row.Cells(4).Style.BackColor)
+            Assert.Equal(0, Rows("SELECT * FROM Form_SH2").Rows.Count)
+        End Sub
+        ' Each Excel layout opens the workbook shipped beside the program (the runner's folder here)
+        ' in its document control.
+        <Theory>
+        <InlineData("FrmCHGExcel")>
+        <InlineData("FormSH_6_Excel")>
+        <InlineData("FormSH_3Excel")>
+        <InlineData("FrmMBP_3Excel")>
+        <InlineData("RegisterKmp_Ex")>
+        <InlineData("Frm_MBPExcel1")>
+        <InlineData("FormSHEX_10")>
+        Public Sub ExcelLayoutsOpenTheirShippedWorkbook(ByVal name As String)
+            Dim shipped = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*").ToList()
+            shipped.Add(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"))
+            For Each f In shipped
+                Dim t = f.Replace(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar), Application.StartupPath)
+                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(t))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
+            If name = "RegisterKmp_Ex" Then CObj(frm).sendoption("") Else CObj(frm).sendoption(0, 0)
+            frm.Show()
+            For i = 1 To 20
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Assert.Contains(AllControls(frm), Function(c) c.GetType().Name = "AxFramerControl" AndAlso CObj(c).ActiveDocument IsNot Nothing)
+        End Sub
+
+        Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+            Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+        End Function
     End Class
 End Namespace
