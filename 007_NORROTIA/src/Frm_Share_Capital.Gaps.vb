@@ -14,7 +14,12 @@ Partial Class Frm_Share_Capital
     Private Function CheckSpecialChar(ByVal p1 As Object) As Object
         Return Nothing
     End Function
-    Private Company_Code As Object
+    ' The company worked on, for which the MGT-7 rows are saved.
+    Private ReadOnly Property Company_Code As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend NotInheritable Class CultureConfig
         Public Shared Function ApplyCulture(ParamArray args() As Object) As Object
             Return Nothing
@@ -107,8 +112,9 @@ Partial Class Frm_Share_Capital
     Friend WithEvents Txt_R7C4 As New TextBox
     Friend WithEvents Txt_R8C4 As New TextBox
     Friend WithEvents Txt_R9C4 As New TextBox
-    Private Function ValidateEntries() As Object
-        Return Nothing
+    ' The entries are checked by the form's own validate_Total.
+    Private Function ValidateEntries() As Boolean
+        Return validate_Total()
     End Function
     Friend NotInheritable Class VarsV
         Public Shared MsgTitle As Object
