@@ -38,8 +38,9 @@ Partial Class Frm_ShareHolding
     Private Sub CalculateField(ByVal TagId As String, ByVal txt As TextBox)
         FillData(TagId, txt)
     End Sub
-    Private Function CallSaveButton_VarlidateData() As Object
-        Return Nothing
+    ' The sheet is checked by chkDBSY6AAselcted, which answers True when a cell fails.
+    Private Function CallSaveButton_VarlidateData() As Boolean
+        Return Not chkDBSY6AAselcted()
     End Function
     Private ConnImage As Object
     Private ConstANT_OTHERSNAME As Object
@@ -57,7 +58,12 @@ Partial Class Frm_ShareHolding
         Public Shared tSY6AACol As Object
         Public Shared tSA1459 As Object
     End Class
-    Private DatabaseDefault As Object
+    ' The company worked on, for which the rows are saved.
+    Private ReadOnly Property DatabaseDefault As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend WithEvents DivTxt As New TextBox
     Friend WithEvents DivuTxt As New TextBox
     Friend WithEvents DivvTxt As New TextBox
