@@ -6,7 +6,7 @@ Partial Class ClsImportMultiXMLFormAoc4
     ''' </summary>
     Private Function Aoc4EncryptForRun(ByVal sourceFile As String, ByVal workFile As String) As Boolean
         Try
-            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(workFile))
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(workFile.Replace("\"c, System.IO.Path.DirectorySeparatorChar)))
             System.IO.File.Copy(sourceFile, workFile, True)
             Return System.IO.File.Exists(workFile)
         Catch ex As Exception

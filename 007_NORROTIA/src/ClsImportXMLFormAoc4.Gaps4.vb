@@ -46,7 +46,8 @@ Partial Class ClsImportXMLFormAoc4
         Public Const machineName As String = "machineName"
     End Class
     Friend NotInheritable Class ConstantData
-        Public Const MCAEnableVal As String = ""
+        ' FlagN9 of a company made from the MCA prefill: 1 (yes).
+        Public Const MCAEnableVal As Integer = 1
     End Class
     Friend Function ConValToYesNoVal(ByVal arg1 As Object) As Object
         Return Nothing
@@ -72,8 +73,18 @@ Partial Class ClsImportXMLFormAoc4
     End Sub
     Friend Sub FunBALSHID()
     End Sub
-    Friend Function funcCompId(ByVal arg1 As Object) As Object
-        Return Nothing
+    ' The id of the company holding that CIN (company details list one table per company id, with
+    ' its tnm_CompanyCIN); 0 when none does.
+    Friend Function funcCompId(ByVal cin As Object) As Integer
+        getCompanyDetails()
+        If dsComp IsNot Nothing Then
+            For Each dt As DataTable In dsComp.Tables
+                If dt.Columns.Contains("tnm_CompanyCIN") AndAlso IsNumeric(dt.TableName) Then
+                    If dt.Select("tnm_CompanyCIN='" & CheckSingleQuote(cin) & "'").Length > 0 Then Return CInt(dt.TableName)
+                End If
+            Next
+        End If
+        Return 0
     End Function
     Friend Sub funcContext_Insert_Balsheet()
     End Sub
@@ -102,23 +113,30 @@ Partial Class ClsImportXMLFormAoc4
     End Sub
     Friend Sub funStandalones()
     End Sub
-    Friend Function FunValidateImport(ByVal arg1 As Object) As Boolean
-        Return False
+    ' The filing's company is checked against the prefill and made (CheckLogin); its id is then the
+    ' import's company.
+    Friend Function FunValidateImport(ByRef msg As String) As Boolean
+        Return CheckLogin(msg)
     End Function
     Friend Sub FunWrite_AuditResult()
     End Sub
+    ' The general information of the filing, under the filing's year.
     Friend Sub FunwriteGen()
+        flag = liFinYear
+        runFirstAOC4()
     End Sub
     Friend Sub FunXBRL()
     End Sub
     Friend NotInheritable Class GeneralConstantData
-        Public Const Company As String = ""
+        ' TypeOfComp as the company master stores it: 1 a company, 2 otherwise (LLP).
+        Public Const Company As Integer = 1
         Public Const ConNcYearData As String = ""
         Public Const FullYearVal As String = ""
-        Public Const Fy2019_Cal As String = ""
-        Public Const Fy2019_V As String = ""
+        ' FlagN4 as the company master stores it (1 or 0): 0 for a 2019 first year, else 1.
+        Public Const Fy2019_Cal As Integer = 0
+        Public Const Fy2019_V As String = "2019"
         Public Const HalfyearVal As String = ""
-        Public Const LLP As String = ""
+        Public Const LLP As Integer = 2
         Public Const NoDefaultVal As String = ""
         Public Const StatePCLtdbySharesval As String = ""
         Public Const StatePCLtdval As String = ""

@@ -276,5 +276,24 @@ Namespace XmlImport
             Assert.Equal(2022, CInt(saved.Rows(1)(2)))
             Assert.Contains("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
         End Sub
+
+        <Fact>
+        Public Sub AOC4ImportMakesTheCompanyAndSavesItsGeneralInformation()
+            StartMcaHost()
+            m_PickFile = Fixture("AOC4.xml")
+            Dim objImport As New ClsImportMultiXMLFormAoc4
+            ' Its working copy goes to this test's folder (the runner's folder is shared).
+            GetType(ClsImportMultiXMLFormAoc4).GetField("tempSourceFolder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(objImport, Path.Combine(m_Folder, "aoc_4.xml"))
+            objImport.ImportSingle_MGT7_Aoc4()
+            Pump(300)
+            ' The company is made from the filing's CIN and the prefill, and the filing's general
+            ' information is saved for it.
+            Dim company = Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'")
+            Assert.True(company.Rows.Count = 1, String.Join("|", m_Messages))
+            Dim saved = Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'")
+            Assert.True(saved.Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Equal("2023-03-31", saved.Rows(0)(0))
+            Assert.Contains("Successfully imported", m_Messages)
+        End Sub
     End Class
 End Namespace
