@@ -9,8 +9,13 @@ Partial Class cls_Generatexml_Form23ACA
     End Function
     Friend GlobFlag As Object
     Friend GlobPAN As Object
-    Friend Function UtilsDecimal(ByVal arg1 As Object, Optional ByVal arg2 As Object = Nothing) As String
-        Return ""
+    ' A layout or data cell: with "BOOL" its number (0 when empty), with "TEXT" its text, and with no
+    ' kind the text as written into the XML file (its markup characters escaped).
+    Friend Function UtilsDecimal(ByVal value As Object, Optional ByVal kind As Object = Nothing) As String
+        Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value).Trim)
+        If kind Is Nothing Then Return System.Security.SecurityElement.Escape(text)
+        If CStr(kind).ToUpper = "BOOL" Then Return CStr(Val(text))
+        Return text
     End Function
     Friend NotInheritable Class UtilShared
         Public Shared Function GetCountryName(ParamArray args() As Object) As String
