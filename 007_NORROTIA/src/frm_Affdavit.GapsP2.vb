@@ -3,7 +3,12 @@
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 Partial Public Class frm_Affdavit
     Private NotInheritable Class CommanClass
-        Friend Const [DispName] As String = ""
+        ' The company whose directors the document lists: the company worked on.
+        Friend Shared ReadOnly Property DispName As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Friend Const [VVCMsg] As String = ""
     End Class
     Private NotInheritable Class VVSCF

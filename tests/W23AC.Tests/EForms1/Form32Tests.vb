@@ -17,5 +17,18 @@ Namespace EForms1
             Assert.Single(Messages)
             Assert.Equal(0, Query("SELECT * FROM Form32").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub DIR12ChecklistOpensTheTickedDocumentFromItsTemplate()
+            Dim chk As New Frm_chklistdir
+            m_UnderTest.Add(chk)
+            chk.Show()
+            Messages.Clear()
+            Field(Of CheckBox)(chk, "chk_1").Checked = True
+            Field(Of Button)(chk, "btn_print").PerformClick()
+            Pump()
+            Assert.DoesNotContain(Messages, Function(m) m.Contains("Template Folder"))
+            Assert.NotNull(Opened(Of frm_Affdavit)())
+        End Sub
     End Class
 End Namespace
