@@ -82,7 +82,7 @@ Partial Class frm_Form2
     Friend lblDate2 As New Label
     Friend lblDate3 As New Label
     Friend lblOption As New Label
-    Friend optOption As Object
+    Friend optOption As New RadioButton
     Friend chkItem3 As New CheckBox
     Friend chkItem4 As New CheckBox
     Friend chkItem9 As New CheckBox
@@ -90,9 +90,9 @@ Partial Class frm_Form2
     Friend chkItem11 As New CheckBox
     Friend chkItem12 As New CheckBox
     Friend lblDetail1 As New Label
-    Friend ctlDetail1 As Object
+    Friend ctlDetail1 As New WebControl.WebCombo
     Friend lblDetail2 As New Label
-    Friend ctlDetail2 As Object
+    Friend ctlDetail2 As New WebControl.WebCombo
     Friend lblCombo As New Label
     Friend cmbCombo As New WebControl.WebCombo
     Friend txtText4 As New TextBox
