@@ -403,7 +403,7 @@ End Class
 
 Friend NotInheritable Class RegisterMBP_4
     Public Const TAB_NAME_M4 As String = "tbl_RegisterMBP_4"
-    Public Const COMP_ID_M4 As String = "Dateofmeeting"
+    Public Const COMP_ID_M4 As String = "Date_ofmeeting"
 End Class
 
 Friend NotInheritable Class RegisterMBP_42

@@ -275,6 +275,24 @@ Public Class MBP_4_DALC
         Return result
     End Function
     ''' <summary>
+    ''' Deletes the rows of TAB_NAME_M4 with the given Ids (the rows taken out of the register's grid).
+    ''' </summary>
+    Public Function DeleteIds(ByVal ids As List(Of Long)) As Boolean
+        Dim ConC As New ConClass(ConnectionString)
+        Try
+            If Not ConC.Open() Then Return False
+            For Each id As Long In ids
+                Dim cmd As New OleDbCommand
+                cmd.CommandText = "delete from " & RegisterMBP_4.TAB_NAME_M4 & " where Id = ?"
+                cmd.Parameters.AddWithValue("?", id)
+                ConC.ExecuteNonQuery(cmd)
+            Next
+            Return True
+        Finally
+            ConC.Close()
+        End Try
+    End Function
+    ''' <summary>
     ''' Loads both register tables into one DataSet, one query per table, with each table named
     ''' after its source table.
     ''' </summary>

@@ -135,6 +135,13 @@ Public Class MBP_4_BLL
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
 
+    ''' <summary>Deletes the company's register rows with the given Ids.</summary>
+    Public Function DeleteIds(ByVal ids As List(Of Long), ByVal compId As Integer) As Boolean
+        Using dalc As New MBP_4_DALC(compId)
+            Return dalc.DeleteIds(ids)
+        End Using
+    End Function
+
     Public Function GetData_MBP_4(ByVal DateFrom As Integer, ByVal DateTO As Integer, ByVal compId As Integer) As DataSet
         ' An attempt that throws leaves ds unchanged, so the caller gets this empty DataSet when
         ' no fetch succeeds.

@@ -5,7 +5,7 @@ Partial Class RegisterMBP_4
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub ucu() Handles MyBase.Load, DtBCT.EditingControlShowing, DtBCT.CellValidating, DtBCT.RowsAdded, DtBCT.CellMouseClick, DtBCT.MouseClick, DgDr.DataError, BackgroundWorker1.DoWork
+    Private Sub ucu()
         ' The uaj container is handed to both grids and both context menus when they are
         ' constructed, so disposing uaj also disposes those components.
         Me.uaj = New System.ComponentModel.Container
@@ -928,6 +928,10 @@ Partial Class RegisterMBP_4
         Me.Controls.Add(Me.tbtn_reportview)
         Me.DgvDirconcerned = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DgvDirconcerned)
+        ' The 18 columns UpdatedReason4b and LoadData4b read by index; the four dates are calendar cells.
+        For Each c As String In {"Id", "No", "FlagN1", "Party_Name", "dir_Name", "Relcompany", "Term_Condition", "whethertran", "Date_ofmeeting", "No_ofdirector", "dir_viotfavior", "dir_viotingaginest", "dir_remaningnature", "date_ofNextmeeting", "refernce_term", "amount_Of_Contract", "date_Of_share", "Remarks"}
+            Me.DgvDirconcerned.Columns.Add(If(c = "FlagN1" OrElse c.StartsWith("Date_of", StringComparison.OrdinalIgnoreCase), CType(New GenericDataGridView.GenericDataGridView.CalendarColumn With {.Name = c, .HeaderText = c}, DataGridViewColumn), New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = c, .HeaderText = c}))
+        Next
         Me.DataGridMBP_4ii = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DataGridMBP_4ii)
         Me.DgProducts = New System.Windows.Forms.DataGridView()

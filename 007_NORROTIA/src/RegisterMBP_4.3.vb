@@ -105,7 +105,7 @@ Partial Public Class RegisterMBP_4
 
     End Sub
 
-    Private Sub SaveData()
+    Private Sub SaveData() Handles btnSave.Click
 
         cfg = New frm_wait
         cfg.Show()

@@ -25,11 +25,12 @@ Partial Public Class RegisterMBP_4
     ''' </summary>
     Private Sub UpdatedReason4b() Handles BtnUpdate4b.Click
         For i As Integer = 0 To DgvDirconcerned.RowCount - 1
+            If DgvDirconcerned.Rows(i).IsNewRow Then Continue For
             oBll.Data_MBP_4.Id = DgvDirconcerned.Rows(i).Cells(0).Value
             ' An empty cell or one not later than Date.MinValue is saved as 0, which LoadData4b in
             ' turn shows as an empty string, so a blank date stays blank on a load, save and
             ' reload.
-            If DgvDirconcerned.Rows(i).Cells(2).Value._IsNotNothing AndAlso DgvDirconcerned.Rows(i).Cells(2).Value.Date > Date.MinValue Then
+            If TypeOf DgvDirconcerned.Rows(i).Cells(2).Value Is Date AndAlso DgvDirconcerned.Rows(i).Cells(2).Value.Date > Date.MinValue Then
                 ' The value from DateToNumber is narrowed to Int64 before it is stored on the
                 ' record.
                 oBll.Data_MBP_4.FlagN1 = Convert.ToInt64(DateToNumber(DgvDirconcerned.Rows(i).Cells(2).Value))
@@ -46,7 +47,7 @@ Partial Public Class RegisterMBP_4
             oBll.Data_MBP_4.wethertran = DgvDirconcerned.Rows(i).Cells(7).Value
             ' Same blank-to-zero rule as the first date column, applied here to the meeting date
             ' in column 8.
-            If DgvDirconcerned.Rows(i).Cells(8).Value._IsNotNothing AndAlso DgvDirconcerned.Rows(i).Cells(8).Value.Date > Date.MinValue Then
+            If TypeOf DgvDirconcerned.Rows(i).Cells(8).Value Is Date AndAlso DgvDirconcerned.Rows(i).Cells(8).Value.Date > Date.MinValue Then
                 oBll.Data_MBP_4.Dateofmeeting = Convert.ToInt64(DateToNumber(DgvDirconcerned.Rows(i).Cells(8).Value))
             Else
                 oBll.Data_MBP_4.Dateofmeeting = 0
@@ -57,14 +58,14 @@ Partial Public Class RegisterMBP_4
             oBll.Data_MBP_4.dirremaningnature = DgvDirconcerned.Rows(i).Cells(12).Value
             ' Columns 13 and 16 follow the same rule, so all four date columns read here are
             ' exactly the four that LoadData4b converts from stored numbers.
-            If DgvDirconcerned.Rows(i).Cells(13).Value._IsNotNothing AndAlso DgvDirconcerned.Rows(i).Cells(13).Value.Date > Date.MinValue Then
+            If TypeOf DgvDirconcerned.Rows(i).Cells(13).Value Is Date AndAlso DgvDirconcerned.Rows(i).Cells(13).Value.Date > Date.MinValue Then
                 oBll.Data_MBP_4.dateofNextmeeting = Convert.ToInt64(DateToNumber(DgvDirconcerned.Rows(i).Cells(13).Value))
             Else
                 oBll.Data_MBP_4.dateofNextmeeting = 0
             End If
             oBll.Data_MBP_4.refernceterm = DgvDirconcerned.Rows(i).Cells(14).Tag
             oBll.Data_MBP_4.amountOfContract = DgvDirconcerned.Rows(i).Cells(15).Value
-            If DgvDirconcerned.Rows(i).Cells(16).Value._IsNotNothing AndAlso DgvDirconcerned.Rows(i).Cells(16).Value.Date > Date.MinValue Then
+            If TypeOf DgvDirconcerned.Rows(i).Cells(16).Value Is Date AndAlso DgvDirconcerned.Rows(i).Cells(16).Value.Date > Date.MinValue Then
                 oBll.Data_MBP_4.dateOfshare = Convert.ToInt64(DateToNumber(DgvDirconcerned.Rows(i).Cells(16).Value))
             Else
                 oBll.Data_MBP_4.dateOfshare = 0
@@ -82,6 +83,7 @@ Partial Public Class RegisterMBP_4
     ''' </summary>
     Private Sub UpdatedReasonMBP4ii() Handles BtnUpdate4ii.Click
         For i As Integer = 0 To DataGridMBP_4ii.RowCount - 1
+            If DataGridMBP_4ii.Rows(i).IsNewRow Then Continue For
             oBll.Data_MBP_42.Id = DataGridMBP_4ii.Rows(i).Cells(0).Value
             oBll.Data_MBP_42.NameofCom = DataGridMBP_4ii.Rows(i).Cells(1).Value
             oBll.Data_MBP_42.NameDirector = DataGridMBP_4ii.Rows(i).Cells(2).Value
@@ -91,7 +93,7 @@ Partial Public Class RegisterMBP_4
             ' keeps whatever it held before this row, either the previous row's value or its
             ' starting value, and the row is still saved.
             Try
-                If DataGridMBP_4ii.Rows(i).Cells(4).Value._IsNotNothing AndAlso DataGridMBP_4ii.Rows(i).Cells(4).Value.Date > Date.MinValue Then
+                If TypeOf DataGridMBP_4ii.Rows(i).Cells(4).Value Is Date AndAlso DataGridMBP_4ii.Rows(i).Cells(4).Value.Date > Date.MinValue Then
                     oBll.Data_MBP_42.dateofInterst = Convert.ToInt64(DateToNumber(DataGridMBP_4ii.Rows(i).Cells(4).Value))
                 Else
                     oBll.Data_MBP_42.dateofInterst = 0
@@ -148,8 +150,8 @@ Partial Public Class RegisterMBP_4
         DgvDirconcerned.Rows.Clear()
         Dim r = 0
         If dtw IsNot Nothing Then
-            If dtw.Tables("MBP_4") IsNot Nothing Then
-                For Each dr As DataRow In dtw.Tables("MBP_4").Rows
+            If dtw.Tables("tbl_RegisterMBP_4") IsNot Nothing Then
+                For Each dr As DataRow In dtw.Tables("tbl_RegisterMBP_4").Rows
                     ' Because the grid was just cleared, the index returned by Add equals r on
                     ' every pass.
                     Dim indexR As Integer = DgvDirconcerned.Rows.Add()
@@ -159,44 +161,44 @@ Partial Public Class RegisterMBP_4
                     ' UpdatedReason4b converts back to numbers.
                     If dr("FlagN1") > 0 Then
                         Dim Newdate As Decimal = dr("FlagN1")
-                        DgvDirconcerned.Rows(r).Cells(2).Value = NumberToDate(Newdate).Date.ToString("dd/MM/yyyy")
+                        DgvDirconcerned.Rows(r).Cells(2).Value = NumberToDate(Newdate).Date
                     Else
                         DgvDirconcerned.Rows(r).Cells(2).Value = ""
                     End If
-                    DgvDirconcerned.Rows(r).Cells(3).Value = dr("NameParty")
-                    DgvDirconcerned.Rows(r).Cells(4).Value = dr("NameDirector")
-                    DgvDirconcerned.Rows(r).Cells(5).Value = dr("RelCompany")
+                    DgvDirconcerned.Rows(r).Cells(3).Value = NZ(dr("Party_Name"))
+                    DgvDirconcerned.Rows(r).Cells(4).Value = NZ(dr("dir_Name"))
+                    DgvDirconcerned.Rows(r).Cells(5).Value = NZ(dr("RelCompany"))
                     ' TermCondition goes into the Tag, not the Value, so it is kept on the cell
                     ' for the save without being shown as the cell's value.
-                    DgvDirconcerned.Rows(r).Cells(6).Tag = dr("TermCondition")
-                    DgvDirconcerned.Rows(r).Cells(7).Value = dr("WetherTransact")
-                    If dr("DateMeeting") > 0 Then
-                        Dim Newdate As Decimal = dr("DateMeeting")
-                        DgvDirconcerned.Rows(r).Cells(8).Value = NumberToDate(Newdate).Date.ToString("dd/MM/yyyy")
+                    DgvDirconcerned.Rows(r).Cells(6).Tag = NZ(dr("Term_Condition"))
+                    DgvDirconcerned.Rows(r).Cells(7).Value = NZ(dr("whethertran"))
+                    If dr("Date_ofmeeting") > 0 Then
+                        Dim Newdate As Decimal = dr("Date_ofmeeting")
+                        DgvDirconcerned.Rows(r).Cells(8).Value = NumberToDate(Newdate).Date
                     Else
                         DgvDirconcerned.Rows(r).Cells(8).Value = ""
                     End If
 
-                    DgvDirconcerned.Rows(r).Cells(9).Value = dr("NumofDirector")
-                    DgvDirconcerned.Rows(r).Cells(10).Value = dr("DirectorFaviour")
-                    DgvDirconcerned.Rows(r).Cells(11).Value = dr("DireAgainst")
-                    DgvDirconcerned.Rows(r).Cells(12).Value = dr("RemainingDirect")
-                    If dr("DateNextMeet") > 0 Then
-                        Dim Newdate As Decimal = dr("DateNextMeet")
-                        DgvDirconcerned.Rows(r).Cells(13).Value = NumberToDate(Newdate).Date.ToString("dd/MM/yyyy")
+                    DgvDirconcerned.Rows(r).Cells(9).Value = dr("No_ofdirector")
+                    DgvDirconcerned.Rows(r).Cells(10).Value = NZ(dr("dir_viotfavior"))
+                    DgvDirconcerned.Rows(r).Cells(11).Value = NZ(dr("dir_viotingaginest"))
+                    DgvDirconcerned.Rows(r).Cells(12).Value = NZ(dr("dir_remaningnature"))
+                    If dr("date_ofNextmeeting") > 0 Then
+                        Dim Newdate As Decimal = dr("date_ofNextmeeting")
+                        DgvDirconcerned.Rows(r).Cells(13).Value = NumberToDate(Newdate).Date
                     Else
                         DgvDirconcerned.Rows(r).Cells(13).Value = ""
                     End If
 
-                    DgvDirconcerned.Rows(r).Cells(14).Tag = dr("ParticipirpateTransaction")
-                    DgvDirconcerned.Rows(r).Cells(15).Value = dr("AmountTransaction")
-                    If dr("DateshareHoldEx") > 0 Then
-                        Dim Newdate As Decimal = dr("DateshareHoldEx")
-                        DgvDirconcerned.Rows(r).Cells(16).Value = NumberToDate(Newdate).Date.ToString("dd/MM/yyyy")
+                    DgvDirconcerned.Rows(r).Cells(14).Tag = NZ(dr("refernce_term"))
+                    DgvDirconcerned.Rows(r).Cells(15).Value = dr("amount_Of_Contract")
+                    If dr("date_Of_share") > 0 Then
+                        Dim Newdate As Decimal = dr("date_Of_share")
+                        DgvDirconcerned.Rows(r).Cells(16).Value = NumberToDate(Newdate).Date
                     Else
                         DgvDirconcerned.Rows(r).Cells(16).Value = ""
                     End If
-                    DgvDirconcerned.Rows(r).Cells(17).Tag = dr("Note")
+                    DgvDirconcerned.Rows(r).Cells(17).Tag = NZ(dr("Remarks"))
                     r = r + 1
                 Next
                 DgvDirconcerned.Rows(DgvDirconcerned.Rows.Count - 1).Cells(3).Value = DgvDirconcerned.Rows.Count

@@ -36,10 +36,18 @@ Partial Class RegisterMBP_4
     Friend txtreceipt As Object
     Friend txtprojexpend As Object
     Friend txtprojgrntuse As Object
-    Friend P_User_info As Object
+    ''' <summary>The company worked on, whose register is listed and saved.</summary>
+    Friend ReadOnly Property P_User_info As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend Sub Load_Images(ParamArray args() As Object)
     End Sub
-    Friend Sub Getdata_ActionReport(ParamArray args() As Object)
+    ''' <summary>Lists the register rows Getdata fetched in the grids.</summary>
+    Friend Sub Getdata_ActionReport()
+        dtw = Ds
+        LoadData4b()
     End Sub
     Friend P_Objsystem As Object
     Friend strSign1 As Object
@@ -55,14 +63,25 @@ Partial Class RegisterMBP_4
     Friend amtgrntrecdash As Object
     Friend amtprojend As Object
     Friend amtprojgrntuse As Object
-    Friend Sub DeleteFromDB(ParamArray args() As Object)
+    ''' <summary>Deletes from the register the rows listed last that are no longer in the grid.</summary>
+    Friend Sub DeleteFromDB()
+        If dtw Is Nothing OrElse dtw.Tables("tbl_RegisterMBP_4") Is Nothing Then Exit Sub
+        Dim kept = DgvDirconcerned.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(If(r.Cells(0).Value, 0L))).ToList()
+        Dim gone = dtw.Tables("tbl_RegisterMBP_4").Rows.Cast(Of DataRow)().Select(Function(d) CLng(d("Id"))).Where(Function(id) Not kept.Contains(id)).ToList()
+        If gone.Count > 0 Then RegisterMBP_4_BLL.DeleteIds(gone, P_User_info)
     End Sub
-    Friend Sub SaveimageDB(ParamArray args() As Object)
+    ''' <summary>Puts the grids' rows into the BLL the save inserts from.</summary>
+    Friend Sub SaveimageDB()
+        oBll = RegisterMBP_4_BLL
+        UpdatedReason4b()
+        UpdatedReasonMBP4ii()
     End Sub
     Friend Function GetXMLLanguageDescription(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Sub LoadData4c(ParamArray args() As Object)
+    ''' <summary>After the contracts, the second grid of the register is listed.</summary>
+    Friend Sub LoadData4c()
+        LoadData4ii()
     End Sub
     Friend d_OrReg_DataNo As Object
     Friend d_OrReg_DataTag As Object
@@ -78,7 +97,8 @@ Partial Class RegisterMBP_4
     Friend Function Check_ValidateMBP3(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend Sub CloseForm(ParamArray args() As Object)
+    Friend Sub CloseForm()
+        Me.Close()
     End Sub
     Friend Sub FindData(ParamArray args() As Object)
     End Sub

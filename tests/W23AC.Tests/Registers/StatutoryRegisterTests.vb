@@ -102,6 +102,36 @@ Namespace Registers
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
         <Fact>
+        Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
+            Dim frm = Open(New RegisterMBP_4)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i = 1 To 10
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            ' The period listed: dtp_Dated starts it, dtp_from ends it.
+            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
+            Dim grid = Member(Of DataGridView)(frm, "DgvDirconcerned")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(3).Value = "Nova Traders"
+            row.Cells(8).Value = New Date(2026, 9, 15)
+            row.Cells(15).Value = 120000
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_4")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260915L, CLng(saved.Rows(0)("Date_ofmeeting")))
+            ' Listed again with its stored id and meeting date; a second save updates, not adds.
+            Assert.True(CLng(grid.Rows(0).Cells(0).Value) > 0)
+            Assert.Equal("Nova Traders", CStr(grid.Rows(0).Cells(3).Value))
+            Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Pump()
+            Assert.Equal(1, Rows("SELECT * FROM tbl_RegisterMBP_4").Rows.Count)
+        End Sub
+        <Fact>
         Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
             Dim frm = Open(New FormSH_6)
             frm.sendoption(0, 0)
