@@ -120,10 +120,10 @@ Public Class fmAdddetail
             Cmb_CtNm.Items.Clear()
             Me.Cmb_CtNm.ItemData1.Clear()
             If _ds_namehol IsNot Nothing Then
-                If _ds_namehol.Tables("tblShareLedgerFolio") IsNot Nothing Then
-                    If _ds_namehol.Tables("tblShareLedgerFolio").Rows.Count > 0 Then
+                If _ds_namehol.Tables("tbl") IsNot Nothing Then
+                    If _ds_namehol.Tables("tbl").Rows.Count > 0 Then
                         Dim _valcheck As New ArrayList
-                        Dim _dr() As DataRow = _ds_namehol.Tables("tblShareLedgerFolio").Select("flgsex=" & _idx)
+                        Dim _dr() As DataRow = _ds_namehol.Tables("tbl").Select("flgsex=" & _idx)
                         For _i = 0 To _dr.Length - 1
                             ' Only the first row per CardNum is shown; later rows with the same
                             ' CardNum are skipped, so their flag1 and seelotid are never offered.
@@ -152,12 +152,12 @@ Public Class fmAdddetail
     Private Function getnamesh(ByVal e As Integer) As String
         getnamesh = Nothing
         If _ds_namecomp IsNot Nothing Then
-            If _ds_namecomp.Tables("tblApplicnatMas") IsNot Nothing Then
+            If _ds_namecomp.Tables("ApplicantMaster") IsNot Nothing Then
 
-                If _ds_namecomp.Tables("tblApplicnatMas").Rows.Count > 0 Then
-                    Dim _dr() As DataRow = _ds_namecomp.Tables("tblApplicnatMas").Select("Id=" & e)
+                If _ds_namecomp.Tables("ApplicantMaster").Rows.Count > 0 Then
+                    Dim _dr() As DataRow = _ds_namecomp.Tables("ApplicantMaster").Select("Id=" & e)
                     If _dr.Length > 0 Then
-                        Return DecryptData(_dr(0)("ffullnam"), "String")
+                        Return DecryptData(_dr(0)("FirstApplicantName"), "String")
                     End If
                 End If
             End If

@@ -5121,3 +5121,9 @@ CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no],
 -- The SH-3 register saves into the entity's table Tbl_SHReg3, its list reads the rows as SH_3 under
 -- the names below (Month: the issue date the period is chosen by).
 CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Houlde_Name], [Allottee_Name] AS [jmoha], [Status_of_the_Allottee] AS [groupcompanyname], [Date_Passing_Board_Resolustion] AS [MorageTerm], [Date_SpeciaL_Resolustion] AS [MorageTermAfter], [Issue_Date] AS [DateFinal], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [Nom_shre], [Certificate_Number] AS [NoorderH], [Face_Value] AS [FaceV], [Price_of_Share] AS [PriceV], [Amount_Paid_up] AS [AmtUn], [Amount_Received_in_Cash] AS [AmtCash], [Amount_Received_other_than_Cash] AS [OtherCash], [Lock_In_Period] AS [LocPeriod], [Date_of_Expiry_Lock_In_Period] AS [impoExp], [ReMarks] AS [remarkby], [Date_of_Joining] AS [lastpriceentry], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [basicevoution], [Basis_of_Valuation] AS [organization], [Name_of_the_Valuer] AS [Coment], [Issue_Date] AS [Month] FROM [Tbl_SHReg3];
+-- The add-detail holder list reads the ledger folios as vShareLedgerFolioUpdatedTrsName: share class as
+-- flgsex, the holder (applicant) as CardNum and flag1, the folio's id as seelotid; no transmission or
+-- removal reason is recorded for a folio yet.
+CREATE TABLE [TransmissionTypeMaster] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [TransmissionTypeName] TEXT COLLATE NOCASE);
+CREATE TABLE [RemovalReasonMaster] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [name] TEXT COLLATE NOCASE);
+CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS [TRSNameRemovalReasonId], 0 AS [TRSNAMESHARESHIF_REASON], [AuthcapialMasterId] AS [flgsex], [ApplicantMasterId] AS [CardNum], [ApplicantMasterId] AS [flag1], [Id] AS [seelotid] FROM [ShareLedgerFolio] WHERE [Delflag]=0;

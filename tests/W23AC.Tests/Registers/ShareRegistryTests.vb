@@ -145,6 +145,22 @@ Namespace Registers
                 Threading.Thread.Sleep(50)
             Next
             Assert.Contains("Equity A", combo.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+            ' The holder list: the folios of the class picked, by their holder's name.
+            Dim classId = CLng(Rows("SELECT Id FROM AuthCapitalMaster").Rows(0)(0))
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('S Menon', 0)", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, Delflag) VALUES (" & classId & ", 1, 'F-1', 0)", ex))
+            frm.Close()
+            frm = Open(New fmAdddetail)
+            frm.Show()
+            combo = Field(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            For i As Integer = 1 To 40
+                Pump()
+                If combo.Items.Count > 1 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            combo.SelectedIndex = combo.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) CLng(x) = classId)
+            Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
         End Sub
         <Fact>
         Public Sub LedgerFolioListsTheShareClasses()
