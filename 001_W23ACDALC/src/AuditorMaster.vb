@@ -78,7 +78,7 @@ Public Class AuditorMaster
             j = 0
             If objConnection.Open Then
                 If objConnection.BeginTransaction Then
-                    For i = 0 To (CInt(alist_AuditMaster.Count / 3))
+                    For i = 0 To (CInt(alist_AuditMaster.Count / 3)) - 1
                         ' The guard stops reads past the end of the list. When it fails, auditmast
                         ' keeps the object it already held.
                         If j < alist_AuditMaster.Count Then
@@ -167,7 +167,7 @@ Public Class AuditorMaster
             ' status written. A group that throws midway leaves the previous group's DBOK, and
             ' that would still commit.
             If objWebException.Message = "DBOK" Then
-                objConnection.Commit()
+                ret = objConnection.Commit()
             Else
                 objConnection.RollBack()
                 ret = False

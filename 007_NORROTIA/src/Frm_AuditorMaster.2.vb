@@ -24,16 +24,16 @@ Partial Public Class Frm_AuditorMaster
     Private Function validate() As Boolean
 
         Try
-            If Len(Trim(txtauditc.Text)) = 0 Then
+            If Len(Trim(wtb_auditor_name.Text)) = 0 Then
                 MessageBox.Show("Enter Audititor Name", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtauditc.Focus()
+                wtb_auditor_name.Focus()
 
             ElseIf Len(Trim(txtDisplayname.Text)) = 0 Then
                 Dim result As DialogResult = MessageBox.Show("Enter Display Name", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtDisplayname.Focus()
-            ElseIf txtmembership1.Text.Length <= 0 Then
+            ElseIf wtb_Auditor_Int.Text.Length <= 0 Then
                 Dim rst As DialogResult = MessageBox.Show("Enter Membership Number", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtmembership1.Focus()
+                wtb_Auditor_Int.Focus()
             ElseIf txtpan.Text.Length <= 0 Then
                 Dim result1 As DialogResult = MessageBox.Show("Enter PAN", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtpan.Focus()
@@ -47,12 +47,12 @@ Partial Public Class Frm_AuditorMaster
             ElseIf rdobtncategory2.Checked And txtflagc2.Text.Length > 0 = False Then
                 MessageBox.Show("Enter Flag C2 ", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txtflagc2.Focus()
-            ElseIf Len(Trim(txtAddr1.Text)) = 0 Then
+            ElseIf Len(Trim(wtb_address.Text)) = 0 Then
                 Dim result2 As DialogResult = MessageBox.Show("Enter Address Line 1", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtAddr1.Focus()
-            ElseIf Len(Trim(txtcity.Text)) = 0 Then
+                wtb_address.Focus()
+            ElseIf Len(Trim(wtb_City.Text)) = 0 Then
                 Dim result3 As DialogResult = MessageBox.Show("Enter City", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtcity.Focus()
+                wtb_City.Focus()
             ElseIf Len(Trim(cbostate.Text)) = 0 Then
                 Dim result4 As DialogResult = MessageBox.Show("Select District", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 cbostate.Focus()
@@ -74,13 +74,13 @@ Partial Public Class Frm_AuditorMaster
                 txtpin.Focus()
 
 
-            ElseIf Len(Trim(txtEmail.Text)) = 0 Then
+            ElseIf Len(Trim(wtb_Email.Text)) = 0 Then
                 Dim result8 As DialogResult = MessageBox.Show("Enter E-Mail Address", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtEmail.Focus()
+                wtb_Email.Focus()
 
-            ElseIf txtEmail.IsValidated = False Then
+            ElseIf wtb_Email.IsValidated = False Then
                 MessageBox.Show("Enter Valid E-Mail Address", MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                txtEmail.Focus()
+                wtb_Email.Focus()
 
             Else
                 ' This is the only branch that sets the result.
@@ -103,26 +103,26 @@ Partial Public Class Frm_AuditorMaster
         objAuditor = New W23ACBLL.AuditorMaster
         With objAuditor.Data_AuditMaster
 
-            .AuditorName = txtauditc.Text
+            .AuditorName = wtb_auditor_name.Text
             .DisplayName = txtDisplayname.Text
             ' Category is "2" when the second radio button is checked and "1" otherwise; the two
             ' flags are copied only for category 2 and are left unset here for category 1.
             If rdobtncategory2.Checked = True Then .Auditorcategory = "2" Else .Auditorcategory = "1"
             If rdobtncategory2.Checked = True Then .FlagC1 = txtflagc1.Text
             If rdobtncategory2.Checked = True Then .FlagC2 = txtflagc2.Text
-            .MembershipNum = txtmembership1.Text
+            .MembershipNum = wtb_Auditor_Int.Text
             .PAN = txtpan.Text
 
         End With
         objAuditor.AddAuditorList()
         With objAuditor.Data_AddressAuditor
-            .Line1 = txtAddr1.Text
+            .Line1 = wtb_address.Text
             .Line2 = txtAddr2.Text
             .Pin = txtpin.Text
-            .City = txtcity.Text
-            .email = txtEmail.Text
+            .City = wtb_City.Text
+            .email = wtb_Email.Text
             .District = cbodistrict.Text
-            .Phone = txtphone1.Text
+            .Phone = wtb_Tele_No.Text
             ' When the selected country's item data equals 180, the state is stored as the state
             ' combo's item data id. For any other country, StateId is "0" and the typed state text
             ' goes into StateDetail.
@@ -155,21 +155,30 @@ Partial Public Class Frm_AuditorMaster
 
     End Sub
 
+    ' The visible Save runs the checks and, when they pass, the save (with its wait window).
+    Private Sub btn_Apply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Apply.Click
+        If validate() Then
+            oWaitObj = New frm_wait()
+            oWaitObj.Show()
+            Save()
+        End If
+    End Sub
+
     ''' <summary>
     ''' Resets every input and both ids to 0, and returns the button caption from "&amp;Update" to
     ''' "&amp;Save".
     ''' </summary>
     Private Sub Cleanup()
-        txtauditc.Clear()
+        wtb_auditor_name.Clear()
         txtDisplayname.Clear()
-        txtAddr1.Clear()
+        wtb_address.Clear()
         txtpan.Clear()
         txtAddr2.Clear()
-        txtcity.Clear()
+        wtb_City.Clear()
         cbodistrict.SelectedIndex = -1
-        txtEmail.Clear()
-        txtmembership1.Clear()
-        txtphone1.Clear()
+        wtb_Email.Clear()
+        wtb_Auditor_Int.Clear()
+        wtb_Tele_No.Clear()
         txtpin.Clear()
         txtflagc2.Clear()
         txtflagc1.Clear()
@@ -242,7 +251,7 @@ Partial Public Class Frm_AuditorMaster
         If oDataset Is Nothing = False Then
             If oDataset.Tables(TABLE_AuditorList) Is Nothing = False Then
                 For Each odatarow As DataRow In oDataset.Tables(TABLE_AuditorList).Rows
-                    olvItem = lstvauditorlist.Items.Add(odatarow("AuditorId"))
+                    olvItem = lstvauditorlist.Items.Add(odatarow("id"))
 
 
                     olvItem.SubItems.Add(ReturnString(odatarow(ColName_DisplayName)))

@@ -23,9 +23,9 @@ Partial Class Frm_AuditorMaster
     Private CV_NUMBER As Object
     Private CV_STRING As Object
     Private C_AUDITORLIST As Object
-    Private ColName_DisplayName As Object
-    Private ColName_MembershipNum As Object
-    Private ColName_PAN As Object
+    Private ColName_DisplayName As Object = "display_name"
+    Private ColName_MembershipNum As Object = "membership_num"
+    Private ColName_PAN As Object = "PanNo"
     Private ColumnHeader8 As Object
     Private Sub Dof_Clear_Your_ScreenData()
     End Sub
@@ -38,7 +38,12 @@ Partial Class Frm_AuditorMaster
     Private GLB_MASTER_MAKER_ID As Object
     Private GLB_MDI_PARENT As Object
     Private GLB_MESSAGE_TITLE As Object
-    Private GlobaldtInstDate As Object
+    ' The company worked on (AuditorMaster's Insert and GetAuditordata take it as the company id).
+    Private ReadOnly Property GlobaldtInstDate As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Sub LoadAddressData()
     End Sub
     Private MSG_6046 As Object
@@ -70,7 +75,8 @@ Partial Class Frm_AuditorMaster
     End Sub
     Private Sub ShowRecord()
     End Sub
-    Private TABLE_AuditorList As Object
+    ' The table GetAuditordata returns.
+    Private TABLE_AuditorList As Object = "AuditorMaster"
     Private UD_Amount_Table As Object
     Private components As System.ComponentModel.Container
     Private objMaster As Object

@@ -117,5 +117,33 @@ Namespace CompanyPeople
             Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
             Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
         End Sub
+
+        <Fact>
+        Public Sub AuditorMasterSaveRunsTheChecksOnTheVisibleFields()
+            Dim frm As New Frm_AuditorMaster
+            frm.Sendoption()
+            Open(frm)
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))))
+            ' Display name, PAN, PIN and state are not placed on the screen: given here, the save goes through.
+            For Each pair In {({"txtDisplayname", "Mehta"}), ({"wtb_Auditor_Int", "123456"}), ({"txtpan", "ABCDE1234F"}), ({"wtb_address", "1 Main Road"}), ({"wtb_City", "Pune"}), ({"txtpin", "411001"}), ({"wtb_Email", "audit@mehta.example"})}
+                Member(Of Control)(frm, pair(0)).Text = pair(1)
+                ' Leaving a box checks it.
+                If TypeOf Member(Of Control)(frm, pair(0)) Is WebControl.WebTextBox Then Member(Of WebControl.WebTextBox)(frm, pair(0)).ValidateText()
+            Next
+            Dim country = Member(Of WebControl.WebCombo)(frm, "cbocountry")
+            country.Items.Add("India")
+            country.ItemData.Add(180)
+            country.SelectedIndex = 0
+            Dim state = Member(Of WebControl.WebCombo)(frm, "cbostate")
+            state.Items.Add("Maharashtra")
+            state.ItemData.Add(27)
+            state.SelectedIndex = 0
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
+            Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+        End Sub
     End Class
 End Namespace
