@@ -55,7 +55,9 @@ Partial Class Frm_AuditorMaster
     Private NO_COMPANY_COLUMNS As Object
     Private Sub Open_LstBranch_Click(ByVal p1 As Object)
     End Sub
+    ' Loads the auditor list (on opening and after a save).
     Private Sub Panel_Load_DataBinding_DDL_LL()
+        Loadgrid()
     End Sub
     ''' <summary>Null or DBNull as empty text.</summary>
     Private Function ReturnString(ByVal p1 As Object) As Object

@@ -119,7 +119,7 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
-        Public Sub AuditorMasterSaveRunsTheChecksOnTheVisibleFields()
+        Public Sub AuditorSavedAtTheAuditorMasterIsCheckedStoredAndListed()
             Dim frm As New Frm_AuditorMaster
             frm.Sendoption()
             Open(frm)
@@ -143,6 +143,15 @@ Namespace CompanyPeople
             state.SelectedIndex = 0
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
+            Dim reopened As New Frm_AuditorMaster
+            reopened.Sendoption()
+            Open(reopened)
+            Dim list = Member(Of ListView)(reopened, "lstvauditorlist")
+            Dim until = Now.AddSeconds(10)
+            Do While list.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
             Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
     End Class
