@@ -1406,6 +1406,8 @@ Public Class FormINC_DALC
                 i = Tabld.Add("DirMaster")
                 i = ParamList.Add("*")
                 i = Tabld.Add("DirectorStatus")
+                i = ParamList.Add("*")
+                i = Tabld.Add("DESIGNATION")
 
                 i = ParamList.Add("Tbl_patiSubscriber")
                 i = Tabld.Add("Tbl_patiSubscriber")

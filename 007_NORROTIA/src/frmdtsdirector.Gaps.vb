@@ -2,18 +2,19 @@
 Partial Class frmdtsdirector
     Friend gWebVarApplTitle As Object
     Friend NODATA As Object
-    ' The directors' table GetFrom_dirlist returns, its designation and id columns, and the company worked on.
+    ' The directors' table GetFrom_dirlist returns, its designation and id columns, the company worked on,
+    ' and the designation text column of its DESIGNATION table (first matching row).
     Friend Const FORMSFLAGID As String = "DesignationID"
     Friend ReadOnly Property gCompId As Integer
         Get
             Return CLSCompny.c_CompId
         End Get
     End Property
-    Friend Const FORMSINDX As String = "DirectorMas"
+    Friend Const FORMSINDX As String = "DirMaster"
     Friend Const FORMSVERSIONNO As String = "ID"
     Friend AMNDDIRECEASEDNO As Object
-    Friend drNo1 As Object
-    Friend FORMSNAMEENG3 As Object
+    Friend drNo1 As Integer = 0
+    Friend Const FORMSNAMEENG3 As String = "Designation"
     Friend YY As Object
     ' The designation text a listed director's designation holds (lower case, as compared).
     Friend Const REPORTTYPES20 As String = "director"

@@ -5148,7 +5148,8 @@ CREATE TABLE [20D_CertificateMaster] (
 -- The directors under the names the director additional-details screen lists.
 CREATE VIEW [Directorsdetail] AS SELECT ID AS Id, FName AS FirstName, MName AS Surname, LName AS LastName, '' AS ShortName, '' AS DabitorCreditor, 0 AS FlagForWebsite FROM DirectorMast;
 -- The directors and their designations under the names the register of directors reads (Frmregdir).
-CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstName, MName AS MiddleName, LName AS Lastname, DIN AS DIN_DPIN_PAN FROM DirectorMast;
+CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstName, MName AS MiddleName, LName AS Lastname, DIN AS DIN_DPIN_PAN, DesignationID, FName AS fldForNameEng, MName AS fldForNameArb, LName AS fldForCodeLP FROM DirectorMast;
+CREATE VIEW [DESIGNATION] AS SELECT Id AS DesignationID, Designation FROM DesignationMas;
 CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, 'Director') AS DirectorType FROM DirectorMast d LEFT JOIN DesignationMas g ON g.Id = d.DesignationID;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.

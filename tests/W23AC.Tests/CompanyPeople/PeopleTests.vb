@@ -34,11 +34,16 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
-        Public Sub DirectorDetailsOpenAsTheLauncherOpensThem()
+        Public Sub DirectorDetailsListTheDirectorsByTheirDesignation()
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Asha', 'Rao', 2)")
             Dim frm As New frmdtsdirector
             frm.sendoption()
             Open(frm)
-            Assert.True(frm.Visible)
+            ' The screen shows the full name followed by the first name again.
+            Assert.Equal({"Ravi Sharma Ravi"}, Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Trim))
         End Sub
 
         <Fact>
