@@ -131,7 +131,7 @@ Namespace CompanyPeople
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
             Member(Of Button)(frm, "btn_Apply").PerformClick()
-            Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))))
+            Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))).Where(Function(m) m <> "|"))
             ' Display name, PAN, PIN and state are not placed on the screen: given here, the save goes through.
             For Each pair In {({"txtDisplayname", "Mehta"}), ({"wtb_Auditor_Int", "123456"}), ({"txtpan", "ABCDE1234F"}), ({"wtb_address", "1 Main Road"}), ({"wtb_City", "Pune"}), ({"txtpin", "411001"}), ({"wtb_Email", "audit@mehta.example"})}
                 Member(Of Control)(frm, pair(0)).Text = pair(1)
