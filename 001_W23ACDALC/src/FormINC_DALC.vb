@@ -1408,6 +1408,9 @@ Public Class FormINC_DALC
                 i = Tabld.Add("DirectorStatus")
                 i = ParamList.Add("*")
                 i = Tabld.Add("DESIGNATION")
+                ' The details saved for that director (Tbl_DirPsntAdd) under the names the director details screen reads.
+                i = ParamList.Add("DIRSUMMARY where fldFdrVersion=" & Id)
+                i = Tabld.Add("DIRSUMMARY")
 
                 i = ParamList.Add("Tbl_patiSubscriber")
                 i = Tabld.Add("Tbl_patiSubscriber")

@@ -5705,7 +5705,7 @@ Public Class GetRemotClassObject
                 FormINC_DALC_adddir.Tables.Add(ds.Tables(tblDIR_Directormas).Copy)
                 FormINC_DALC_adddir.AcceptChanges()
             End If
-            For Each name As String In New String() {"DirMaster", "DirectorStatus", "DESIGNATION"}
+            For Each name As String In New String() {"DirMaster", "DirectorStatus", "DESIGNATION", "DIRSUMMARY"}
                 If ds.Tables(name) IsNot Nothing Then FormINC_DALC_adddir.Tables.Add(ds.Tables(name).Copy)
             Next
         End If

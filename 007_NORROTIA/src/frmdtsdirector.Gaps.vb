@@ -15,7 +15,8 @@ Partial Class frmdtsdirector
     Friend AMNDDIRECEASEDNO As Object
     Friend drNo1 As Integer = 0
     Friend Const FORMSNAMEENG3 As String = "Designation"
-    Friend YY As Object
+    ' The Yes code of the ceased flag, as Filldata reads it back (1 checks Yes).
+    Friend YY As Integer = 1
     ' The designation text a listed director's designation holds (lower case, as compared).
     Friend Const REPORTTYPES20 As String = "director"
 End Class

@@ -1,5 +1,5 @@
 ' More members frmdtsdirector uses and no piece declares, written from their callers.
 Partial Class frmdtsdirector
-    ' The "No" code, as YY is the "Yes" code in the other piece: a value the code hides.
-    Friend NN As Object
+    ' The No code of the ceased flag, as Filldata reads it back (0 checks No).
+    Friend NN As Integer = 0
 End Class

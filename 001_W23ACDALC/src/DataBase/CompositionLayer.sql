@@ -5150,6 +5150,7 @@ CREATE VIEW [Directorsdetail] AS SELECT ID AS Id, FName AS FirstName, MName AS S
 -- The directors and their designations under the names the register of directors reads (Frmregdir).
 CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstName, MName AS MiddleName, LName AS Lastname, DIN AS DIN_DPIN_PAN, DesignationID, FName AS fldForNameEng, MName AS fldForNameArb, LName AS fldForCodeLP FROM DirectorMast;
 CREATE VIEW [DESIGNATION] AS SELECT Id AS DesignationID, Designation FROM DesignationMas;
+CREATE VIEW [DIRSUMMARY] AS SELECT Id AS fldAutoId, MasteId AS fldFdrVersion, Years AS years, Month AS mondate, PreviousAdd AS prervneaddtion, EqtNumSh AS propram, EqtAmtSh AS salamt, PreNumSh AS accused, FlagC1 AS categorytype, FlagC2 AS detnoproject, FlagN1 AS fldAmendceasedYN FROM Tbl_DirPsntAdd;
 CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, 'Director') AS DirectorType FROM DirectorMast d LEFT JOIN DesignationMas g ON g.Id = d.DesignationID;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.

@@ -34,7 +34,7 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
-        Public Sub DirectorDetailsListTheDirectorsByTheirDesignation()
+        Public Sub DirectorDetailsListTheDirectorsAndTheDetailsSavedComeBack()
             Query("insert into DesignationMas (Designation) values ('Managing Director')")
             Query("insert into DesignationMas (Designation) values ('Company Secretary')")
             Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
@@ -44,6 +44,18 @@ Namespace CompanyPeople
             Open(frm)
             ' The screen shows the full name followed by the first name again.
             Assert.Equal({"Ravi Sharma Ravi"}, Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Trim))
+            Field(Of TextBox)(frm, "Text_Years").Text = "5"
+            Field(Of TextBox)(frm, "Txt_Month").Text = "2"
+            For Each shares In {"Txt_Equnun", "Txt_Amtshare", "Txt_prenum", "Txt_preAmt"}
+                Field(Of TextBox)(frm, shares).Text = "0"
+            Next
+            Field(Of RadioButton)(frm, "btn_FistsubY").Checked = True
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Dim reopened As New frmdtsdirector
+            reopened.sendoption()
+            Open(reopened)
+            Assert.Equal({"5", "2"}, {Field(Of TextBox)(reopened, "Text_Years").Text, Field(Of TextBox)(reopened, "Txt_Month").Text})
+            Assert.True(Field(Of RadioButton)(reopened, "btn_FistsubY").Checked)
         End Sub
 
         <Fact>
