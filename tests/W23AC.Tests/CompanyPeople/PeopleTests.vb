@@ -34,11 +34,28 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
-        Public Sub DirectorDetailsOpenAsTheLauncherOpensThem()
+        Public Sub DirectorDetailsListTheDirectorsAndTheDetailsSavedComeBack()
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Asha', 'Rao', 2)")
             Dim frm As New frmdtsdirector
             frm.sendoption()
             Open(frm)
-            Assert.True(frm.Visible)
+            ' The screen shows the full name followed by the first name again.
+            Assert.Equal({"Ravi Sharma Ravi"}, Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Trim))
+            Field(Of TextBox)(frm, "Text_Years").Text = "5"
+            Field(Of TextBox)(frm, "Txt_Month").Text = "2"
+            For Each shares In {"Txt_Equnun", "Txt_Amtshare", "Txt_prenum", "Txt_preAmt"}
+                Field(Of TextBox)(frm, shares).Text = "0"
+            Next
+            Field(Of RadioButton)(frm, "btn_FistsubY").Checked = True
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Dim reopened As New frmdtsdirector
+            reopened.sendoption()
+            Open(reopened)
+            Assert.Equal({"5", "2"}, {Field(Of TextBox)(reopened, "Text_Years").Text, Field(Of TextBox)(reopened, "Txt_Month").Text})
+            Assert.True(Field(Of RadioButton)(reopened, "btn_FistsubY").Checked)
         End Sub
 
         <Fact>
@@ -116,6 +133,43 @@ Namespace CompanyPeople
             Open(frm)
             Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
             Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
+        End Sub
+
+        <Fact>
+        Public Sub AuditorSavedAtTheAuditorMasterIsCheckedStoredAndListed()
+            Dim frm As New Frm_AuditorMaster
+            frm.Sendoption()
+            Open(frm)
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))).Where(Function(m) m <> "|"))
+            ' Display name, PAN, PIN and state are not placed on the screen: given here, the save goes through.
+            For Each pair In {({"txtDisplayname", "Mehta"}), ({"wtb_Auditor_Int", "123456"}), ({"txtpan", "ABCDE1234F"}), ({"wtb_address", "1 Main Road"}), ({"wtb_City", "Pune"}), ({"txtpin", "411001"}), ({"wtb_Email", "audit@mehta.example"})}
+                Member(Of Control)(frm, pair(0)).Text = pair(1)
+                ' Leaving a box checks it.
+                If TypeOf Member(Of Control)(frm, pair(0)) Is WebControl.WebTextBox Then Member(Of WebControl.WebTextBox)(frm, pair(0)).ValidateText()
+            Next
+            Dim country = Member(Of WebControl.WebCombo)(frm, "cbocountry")
+            country.Items.Add("India")
+            country.ItemData.Add(180)
+            country.SelectedIndex = 0
+            Dim state = Member(Of WebControl.WebCombo)(frm, "cbostate")
+            state.Items.Add("Maharashtra")
+            state.ItemData.Add(27)
+            state.SelectedIndex = 0
+            Member(Of Button)(frm, "btn_Apply").PerformClick()
+            Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
+            Dim reopened As New Frm_AuditorMaster
+            reopened.Sendoption()
+            Open(reopened)
+            Dim list = Member(Of ListView)(reopened, "lstvauditorlist")
+            Dim until = Now.AddSeconds(10)
+            Do While list.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
+            Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
     End Class
 End Namespace
