@@ -130,7 +130,7 @@ Partial Public Class frm_ShareAllotment
   ''' create a fresh exception holder, replace the dataset with the result of the business-layer
   ''' call, then release the business object and the holder.
   ''' </summary>
-  Private Sub init_cmbCompany() Handles btnSave.Click, dtgrdCapitalDetails.DataError, dtgrdCapitalDetails.CellEnter
+  Private Sub init_cmbCompany() Handles dtgrdCapitalDetails.DataError, dtgrdCapitalDetails.CellEnter
     m_oBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
 
     If (m_oApplicantMasDs IsNot Nothing) Then

@@ -248,7 +248,7 @@ Partial Public Class frm_ShareAllotment
     ''' Saves only after isValidation passes, then refreshes through qjr with the board meeting tab.
     ''' The refresh comes after InsertShareAllotment, so it can see the new qin.
     ''' </summary>
-    Private Sub btnAddNewAllotment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __ne77b9a9ae9e30b0dbdb6f510.Click, __necabcf9456f655b8133caeb0.CellValueChanged, __necabcf9456f655b8133caeb0.DataError
+    Private Sub btnAddNewAllotment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click, __ne77b9a9ae9e30b0dbdb6f510.Click, __necabcf9456f655b8133caeb0.CellValueChanged, __necabcf9456f655b8133caeb0.DataError
         If isValidation() = True Then
             InsertShareAllotment()
             qjb = TAB_SHARE_BOARD_MEETING
@@ -593,7 +593,7 @@ Partial Public Class frm_ShareAllotment
     ''' Empties every input, resets both date pickers to today and unchecks them, clears the
     ''' applicant grid and sets the save button text back to "Save".
     ''' </summary>
-    Private Sub ClearInputFields() Handles __n332078622e9d44ebffd2e1df.Click
+    Private Sub ClearInputFields() Handles btncancel.Click, __n332078622e9d44ebffd2e1df.Click
 
         __n01ba4719c80b6fe911b091a7.Text = ""
 

@@ -15,7 +15,16 @@ Partial Class frm_ShareAllotment
         Return ""
     End Function
     Private INT_TYPE_0 As Object
+    ''' <summary>Lists the company's share classes (authorised capital) in the capital list the save reads, each with its id.</summary>
     Private Sub LoadAllotment(ByVal p1 As Object)
+        Dim ds As DataSet = New W23ACBLL.AuthCapital_BLL().GetDataList(g_sConnstring, BrasatiaException.BrasatiaException.getNewObject())
+        __n4d7b3ef7300acf70c892d832.Items.Clear()
+        __n4d7b3ef7300acf70c892d832.ItemData.Clear()
+        If ds Is Nothing OrElse ds.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then Exit Sub
+        For Each r As DataRow In ds.Tables("WEBTB_Issued_Capital_Master").Rows
+            __n4d7b3ef7300acf70c892d832.Items.Add(CStr(NullToValue(r("txt_captial_master"), "")))
+            __n4d7b3ef7300acf70c892d832.ItemData.Add(CInt(r("id")))
+        Next
     End Sub
     Private Const TAB_SHARE_BOARD_MEETING As Integer = 0
     Private _ETRNoofShareOrigin_Id As Object

@@ -114,6 +114,25 @@ Namespace Registers
         End Sub
 
         <Fact>
+        Public Sub AllotmentListsTheShareClassesAndItsSaveAndCreateNewButtonsRunTheFormsOwnRoutines()
+            SaveShareClass("Equity A")
+            Dim frm = Open(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Dim capital = Member(Of WebCombo)(frm, "__n4d7b3ef7300acf70c892d832")
+            Assert.Equal({"Equity A"}, capital.Items.Cast(Of String)().ToArray())
+            capital.SelectedIndex = 0
+            Member(Of Button)(frm, "btnsave").PerformClick()
+            Pump()
+            Assert.Single(Messages)
+            Assert.Equal(0, Rows("SELECT * FROM Share_Allotment").Rows.Count)
+            Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = "BM-1"
+            Member(Of Button)(frm, "btncancel").PerformClick()
+            Assert.Equal("", Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text)
+        End Sub
+
+        <Fact>
         Public Sub SharePaymentDetailOpensOnce()
             Dim frm = Open(New frm_SharePaymentDetail)
             Dim count As Integer = frm.Controls.Count
