@@ -178,12 +178,12 @@ Public Class frm_ShareAllotmentList
         Dim dtm As Decimal
         If ds_BoardMeeting IsNot Nothing Then
             If ds_BoardMeeting.Tables.Count > 0 Then
-                If ds_BoardMeeting.Tables("MBP1") IsNot Nothing Then
-                    For Each row In ds_BoardMeeting.Tables("MBP1").Rows
+                If ds_BoardMeeting.Tables("BoardMeetingFolio") IsNot Nothing Then
+                    For Each row In ds_BoardMeeting.Tables("BoardMeetingFolio").Rows
                         ' The item text goes into the zero-width Id column, so the ID is stored
                         ' there but not visible.
                         lstitm = lst_ShareAllotmentList.Items.Add(CheckNull(row.Item("MB1ID"), ""))
-                        dtm = CDec(CheckNull(row.Item(""), ""))
+                        dtm = CDec(CheckNull(row.Item("DateofAllotment"), ""))
                         ' Only a positive number is turned into a date, shown as dd/MM/yyyy; zero
                         ' gives a blank cell.
                         If dtm > 0 Then
@@ -236,10 +236,10 @@ Public Class frm_ShareAllotmentList
     Private Function Get_ShareType1(ByVal ShareHolerID As Integer) As String
         Get_ShareType1 = String.Empty
         If ds_Certificate IsNot Nothing Then
-            If ds_Certificate.Tables("MCD0") IsNot Nothing Then
-                Dim Row() As DataRow = ds_Certificate.Tables("MCD0").Select("ID=" & ShareHolerID)
+            If ds_Certificate.Tables("WEBTB_Issued_Capital_Master") IsNot Nothing Then
+                Dim Row() As DataRow = ds_Certificate.Tables("WEBTB_Issued_Capital_Master").Select("ID=" & ShareHolerID)
                 If Row.Length > 0 Then
-                    Get_ShareType1 = Row(0).Item("CDSHTYPEN")
+                    Get_ShareType1 = Row(0).Item("txt_captial_master")
                 End If
             End If
         End If

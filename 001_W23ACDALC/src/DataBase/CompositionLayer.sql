@@ -464,10 +464,6 @@ CREATE TABLE [BoardMeeting_People] (
   [MasterId] INT DEFAULT 0
 );
 
-CREATE TABLE [BoardMeetingFolio] (
-  [Id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [BoardMember] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [MasterId] INT DEFAULT 0
@@ -5127,3 +5123,6 @@ CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Ho
 CREATE TABLE [TransmissionTypeMaster] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [TransmissionTypeName] TEXT COLLATE NOCASE);
 CREATE TABLE [RemovalReasonMaster] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [name] TEXT COLLATE NOCASE);
 CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS [TRSNameRemovalReasonId], 0 AS [TRSNAMESHARESHIF_REASON], [AuthcapialMasterId] AS [flgsex], [ApplicantMasterId] AS [CardNum], [ApplicantMasterId] AS [flag1], [Id] AS [seelotid] FROM [ShareLedgerFolio] WHERE [Delflag]=0;
+-- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
+-- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
+CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;

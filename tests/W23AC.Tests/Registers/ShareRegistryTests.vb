@@ -130,6 +130,17 @@ Namespace Registers
             Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = "BM-1"
             Member(Of Button)(frm, "btncancel").PerformClick()
             Assert.Equal("", Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text)
+
+            Dim bll As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
+            bll.DataShareBoardMeeting.AuthcapialMasterId = 1
+            bll.DataShareBoardMeeting.ActualShrAllot = 500
+            bll.AddShareBoardMeeting_AsParent()
+            bll.AddShareBoardMeeting_MBP1()
+            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject(), 1))
+            Dim list = Open(New frm_ShareAllotmentList)
+            list.Sendoption(CommonConstants.AllotformUpdate)
+            Dim item = Field(Of ListView)(list, "lst_ShareAllotmentList").Items.Cast(Of ListViewItem).Single()
+            Assert.Equal({"Equity A", "500"}, {item.SubItems(2).Text, item.SubItems(3).Text})
         End Sub
 
         <Fact>
