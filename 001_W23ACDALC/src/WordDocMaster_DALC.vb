@@ -232,10 +232,9 @@ Public Class WordDocMaster_DALC
                     cmdSelect = New OleDbCommand
                     ' FrmType is trimmed and single quotes are doubled, so a code of "O'B " is
                     ' matched as 'O''B'.
-                    ArrQWhereCondition.Add("select FORMCODE,DOCID,TXDFORMNAME ,FORMNO,DOCNAME ,DOCPATH,DOCORDER from CmDocMaster where FYEAR= " & Fyear & " and FORMCODE='" & FrmType.Trim.Replace("'", "''") & "'")
+                    ArrQWhereCondition.Add("select * from CmTxDo where FYear= " & Fyear & " and FlagC1='" & FrmType.Trim.Replace("'", "''") & "'")
 
-                    ' Although the rows come from CmDocMaster, the table in the returned DataSet
-                    ' is named CmTxDo.
+                    ' The documents that Insert stores, by year and FlagC1.
                     ArrTableName.Add("CmTxDo")
 
                     cmdSelect.CommandType = CommandType.Text

@@ -133,6 +133,8 @@ Partial Public Class frm_FinancialTagging
         End If
         ' Builds the lookup tables and the category list. It does not load any datasets; those are
         ' loaded by LoadSpreadSheet.
+        ' The year chosen keys this form's stored document (FYear, FlagC1 = the form's name).
+        FyearMaster = FinYear : strDocName = Me.Name
         Call BalanceSheetCategory()
 
         Call defaultmapping()

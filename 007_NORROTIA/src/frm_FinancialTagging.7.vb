@@ -303,7 +303,7 @@ Partial Public Class frm_FinancialTagging
                 data_WordDocMaster.Data_WordDocMaster.Id = intId
 
                 data_WordDocMaster.AddWordDocMaster()
-                If data_WordDocMaster.Insert(e_admin.TableName_WordDocMaster, objBrasatiaException) Then
+                If data_WordDocMaster.Insert(CLSCompny.c_CompId, objBrasatiaException) Then
                     selectDocumentFile = True
                 Else
                     selectDocumentFile = False
@@ -337,7 +337,7 @@ Partial Public Class frm_FinancialTagging
 
         strDocFullPath = ""
         data_WordDocMaster = New WordDocMaster_BLL
-        dsMasterData = data_WordDocMaster.GetData(strDocName, FyearMaster, e_admin.TableName_WordDocMaster)
+        dsMasterData = data_WordDocMaster.GetData(strDocName, FyearMaster, CLSCompny.c_CompId)
 
         If Not dsMasterData Is Nothing Then
             If Not dsMasterData.Tables(e_admin.TableName_WordDocMaster) Is Nothing Then
@@ -376,7 +376,7 @@ Partial Public Class frm_FinancialTagging
                 data_WordDocMaster = New WordDocMaster_BLL
                 ' Reads the just-inserted row back so the local copy and intId match the database
                 ' record.
-                dsMasterData = data_WordDocMaster.GetData(strDocName, FyearMaster, e_admin.TableName_WordDocMaster)
+                dsMasterData = data_WordDocMaster.GetData(strDocName, FyearMaster, CLSCompny.c_CompId)
 
                 If Not dsMasterData Is Nothing Then
                     If Not dsMasterData.Tables(e_admin.TableName_WordDocMaster) Is Nothing Then

@@ -8,14 +8,14 @@ Partial Class frm_FinancialTagging
         Public Shared openingbract As Object
         Public Shared replacenegationsign As Object
         Public Shared ConversionUnit As Object
-        Public Shared commanFromat2 As Object
+        Public Shared commanFromat2 As Object = "."
         Public Shared startfourdigit As Object
         Public Shared starttwodigit As Object
         Public Shared todefault As Object
         Public Shared tendefault As Object
         Public Shared startindex As Object
         Public Shared tenDefault2 As Object
-        Public Shared t1 As Object
+        Public Shared t1 As Object = 1
         Public Shared CELLID As Object
         Public Shared colorcheck As Object
         Public Shared defaultaccountheadpresentlimit As Object
@@ -23,22 +23,22 @@ Partial Class frm_FinancialTagging
         Public Shared DirectoryName As Object
         Public Shared SelectFile As Object
         Public Shared FilterOption As Object
-        Public Shared filenamestartindex As Object
-        Public Shared TableName_WordDocMaster As Object
+        Public Shared filenamestartindex As Object = "\"
+        Public Shared TableName_WordDocMaster As Object = "CmTxDo"
         Public Shared MessageBoxHeading As Object
         Public Shared MessageSelectExcelFile As Object
-        Public Shared novalue As Object
-        Public Shared FileName As Object
-        Public Shared ExcelExtension As Object
-        Public Shared DocumentFolder As Object
-        Public Shared documentIndex As Object
-        Public Shared IndexNumber As Object
-        Public Shared DefaultIndexValue As Object
+        Public Shared novalue As Object = 0
+        Public Shared FileName As Object = "DocName"
+        Public Shared ExcelExtension As Object = ".xls"
+        Public Shared DocumentFolder As Object = "\"
+        Public Shared documentIndex As Object = "Document"
+        Public Shared IndexNumber As Object = "ID"
+        Public Shared DefaultIndexValue As Object = 0
         Public NotInheritable Class ExcelFile
-            Public Shared ToUpper As Object
+            Public Shared ToUpper As Object = ".XLS"
         End Class
         Public NotInheritable Class PDFFIle
-            Public Shared ToUpper As Object
+            Public Shared ToUpper As Object = ".PDF"
         End Class
     End Class
     Friend Function clear_space(ParamArray args() As Object) As String
@@ -778,7 +778,9 @@ Partial Class frm_FinancialTagging
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend HVAL As Object
+    ' Shows the local copy of the stored document (XML Spreadsheet) in the sheet.
     Friend Sub LoadDocumentIntoSheet(ParamArray args() As Object)
+        axframeworknc.XMLData = IO.File.ReadAllText(strDocFullPath)
     End Sub
     Friend CellsMasterId As Object
     Friend Sub Redo_Undo(ParamArray args() As Object)

@@ -144,6 +144,23 @@ Namespace Financial
         End Sub
 
         <Fact>
+        Public Sub OldFinancialTaggingLoadsTheDocumentStoredForTheYear()
+            Dim book = "<?xml version=""1.0""?><Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""BS""><Table><Row><Cell><Data ss:Type=""String"">Share capital</Data></Cell></Row></Table></Worksheet></Workbook>"
+            Dim doc As New W23ACBLL.WordDocMaster_BLL
+            doc.Data_WordDocMaster.DocName = "bs"
+            doc.Data_WordDocMaster.Document = Text.Encoding.UTF8.GetBytes(book)
+            doc.Data_WordDocMaster.FYear = Year
+            doc.Data_WordDocMaster.FlagC1 = "frm_FinancialTagging"
+            doc.AddWordDocMaster()
+            Assert.True(doc.Insert(CLSCompny.c_CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm As New frm_FinancialTagging
+            frm.SendOption()
+            Open(frm)
+            Press(Member(Of Button)(frm, "btnLoadDocument"))
+            Assert.Contains("Share capital", Member(Of AxOWC11.AxSpreadsheet)(frm, "axframeworknc").XMLData)
+        End Sub
+
+        <Fact>
         Public Sub SubsidiaryCountIsTheCompanysOwn()
             Dim main As New MdiMain
             Assert.Equal(2, main.GetNoOfSubComp())
