@@ -62,7 +62,7 @@ Namespace CompanyPeople
                     Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     Shown.Add(f.Text & "|" & If(fi Is Nothing, "", CStr(fi.GetValue(f))))
                     Dim answerWith = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) Answer <> DialogResult.None AndAlso b.Text.Replace("&", "") = Answer.ToString())
-                    If answerWith IsNot Nothing Then answerWith.PerformClick() Else f.Close()
+                    If answerWith IsNot Nothing Then answerWith.PerformClick() Else If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

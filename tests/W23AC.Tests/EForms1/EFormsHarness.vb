@@ -52,7 +52,7 @@ Namespace EForms1
         Public Sub Dispose() Implements IDisposable.Dispose
             m_UnderTest.Clear()
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                f.Close()
+                If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 Pump(100)
             Next
             m_Closer.Stop()
@@ -64,7 +64,7 @@ Namespace EForms1
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Messages.Add(f.Text & ":" & String.Join("|", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                    f.Close()
+                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

@@ -54,7 +54,7 @@ Namespace EForms2
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     m_Closed.Add(f.Text & ": " & MessageText(f))
-                    f.Close()
+                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

@@ -56,7 +56,7 @@ Namespace Financial
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait Then
                     m_Messages.Add(String.Join("|", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                    f.Close()
+                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

@@ -55,7 +55,7 @@ Namespace Meetings
                     Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     m_Messages.Add(f.GetType().Name & ": " & If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                     Dim yes As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK")
-                    If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                    If yes IsNot Nothing Then yes.PerformClick() Else If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

@@ -49,7 +49,7 @@ Namespace Registers
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing Then
                     Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
-                    f.Close()
+                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub

@@ -46,7 +46,7 @@ Namespace XmlImport
         Public Sub Dispose() Implements IDisposable.Dispose
             m_Closer.Stop()
             For Each f As Form In m_UnderTest
-                If Not f.IsDisposed Then f.Close()
+                If Not f.IsDisposed Then If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
             Next
             NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1"
             If m_Host IsNot Nothing Then m_Host.Close()
@@ -65,7 +65,7 @@ Namespace XmlImport
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                    f.Close()
+                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub
