@@ -35,6 +35,8 @@ Namespace Registers
             bll.AddCorporateofficeAdd()
             Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
             CLSCompny.c_CompId = 1
+            ' The screens open on their own, not inside a main window an earlier test left behind.
+            gg_MdiMain = Nothing
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
