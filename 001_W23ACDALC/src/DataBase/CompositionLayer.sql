@@ -3960,10 +3960,29 @@ CREATE TABLE [tbl_FormMGT7] (
   [FY] INT DEFAULT 0
 );
 
+-- The MGT-7 debenture transfers: saved with the financial year in FlagN1, read and deleted by FY.
 CREATE TABLE [tbl_FormMGT7_Debenture] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FY] INT DEFAULT 0,
-  [fyear] INT DEFAULT 0
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [Regdate] INT DEFAULT 0,
+  [TransferType] TEXT COLLATE NOCASE,
+  [Numofshare] TEXT COLLATE NOCASE,
+  [Amount] TEXT COLLATE NOCASE,
+  [LedgerfolioTransferor] TEXT COLLATE NOCASE,
+  [TranferoeFName] TEXT COLLATE NOCASE,
+  [TranferoeMName] TEXT COLLATE NOCASE,
+  [TranferoeLName] TEXT COLLATE NOCASE,
+  [TransfereeFName] TEXT COLLATE NOCASE,
+  [TransfereeMName] TEXT COLLATE NOCASE,
+  [TransfereeLName] TEXT COLLATE NOCASE,
+  [LedgerfolioTransferee] TEXT COLLATE NOCASE,
+  [FlagC1] TEXT COLLATE NOCASE,
+  [FlagC2] TEXT COLLATE NOCASE,
+  [FlagC3] TEXT COLLATE NOCASE,
+  [FlagN1] INT DEFAULT 0,
+  [FlagN2] INT DEFAULT 0,
+  [FlagN3] INT DEFAULT 0,
+  [FY] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL,
+  [fyear] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL
 );
 
 CREATE TABLE [tbl_FormMGT7_FIAdtl] (
@@ -5121,31 +5140,6 @@ CREATE TABLE [Tbl_MstrForm_INC] (
   [FlagN3] DOUBLE DEFAULT 0
 );
 
--- The MGT-7 debenture transfers: saved with the financial year in FlagN1, read and deleted by FY.
-DROP TABLE [tbl_FormMGT7_Debenture];
-CREATE TABLE [tbl_FormMGT7_Debenture] (
-  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [Regdate] INT DEFAULT 0,
-  [TransferType] TEXT COLLATE NOCASE,
-  [Numofshare] TEXT COLLATE NOCASE,
-  [Amount] TEXT COLLATE NOCASE,
-  [LedgerfolioTransferor] TEXT COLLATE NOCASE,
-  [TranferoeFName] TEXT COLLATE NOCASE,
-  [TranferoeMName] TEXT COLLATE NOCASE,
-  [TranferoeLName] TEXT COLLATE NOCASE,
-  [TransfereeFName] TEXT COLLATE NOCASE,
-  [TransfereeMName] TEXT COLLATE NOCASE,
-  [TransfereeLName] TEXT COLLATE NOCASE,
-  [LedgerfolioTransferee] TEXT COLLATE NOCASE,
-  [FlagC1] TEXT COLLATE NOCASE,
-  [FlagC2] TEXT COLLATE NOCASE,
-  [FlagC3] TEXT COLLATE NOCASE,
-  [FlagN1] INT DEFAULT 0,
-  [FlagN2] INT DEFAULT 0,
-  [FlagN3] INT DEFAULT 0,
-  [FY] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL,
-  [fyear] INT GENERATED ALWAYS AS ([FlagN1]) VIRTUAL
-);
 
 -- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
 CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
