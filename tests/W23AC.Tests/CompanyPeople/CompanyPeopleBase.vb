@@ -34,17 +34,7 @@ Namespace CompanyPeople
         End Sub
 
         Protected Shared Sub AddCompany(ByVal name As String)
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = name
-            bll.Data_CompanyList.DisplayName = name
-            bll.AddCompanyList()
-            bll.Data_Login.LoginName = "admin"
-            bll.Data_Login.LoginPassword = "secret"
-            bll.AddLogin()
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save(name, Sub(bll) bll.Data_CompanyList.DisplayName = name)
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

@@ -28,16 +28,7 @@ Namespace EForms1
             Next
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
-            bll.AddCompanyList()
-            bll.Data_Login.LoginName = "admin"
-            bll.Data_Login.LoginPassword = "secret"
-            bll.AddLogin()
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save()
             CLSCompny.c_CompId = 1
             Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = Year
             m_Closer.Start()

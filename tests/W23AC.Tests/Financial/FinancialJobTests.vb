@@ -27,17 +27,7 @@ Namespace Financial
                       Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
-            bll.Data_Login.LoginName = "admin"
-            bll.Data_Login.LoginPassword = "secret"
-            bll.Data_CompanyMaster.SubsdiaryTotNo = 2
-            bll.AddCompanyList()
-            bll.AddLogin()
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save(setFields:=Sub(bll) bll.Data_CompanyMaster.SubsdiaryTotNo = 2)
             CLSCompny.c_CompId = 1
             Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = Year
             m_Closer.Start()

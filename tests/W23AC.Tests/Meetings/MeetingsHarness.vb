@@ -25,16 +25,7 @@ Namespace Meetings
                       Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
-            bll.AddCompanyList()
-            bll.Data_Login.LoginName = "admin"
-            bll.Data_Login.LoginPassword = "secret"
-            bll.AddLogin()
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save()
             CLSCompny.c_CompId = 1
             m_Closer.Start()
         End Sub

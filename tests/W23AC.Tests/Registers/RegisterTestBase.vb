@@ -25,15 +25,7 @@ Namespace Registers
                       Path.Combine(Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
             DatabaseSetup.DBPath = Path.Combine(Folder, "DataBase", "CompositionLayer.mdb")
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
-            bll.AddCompanyList()
-            bll.Data_Login.LoginName = "admin"
-            bll.AddLogin()
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save()
             CLSCompny.c_CompId = 1
             ' The screens open on their own, not inside a main window an earlier test left behind.
             gg_MdiMain = Nothing
@@ -49,7 +41,7 @@ Namespace Registers
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing Then
+                If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing AndAlso Not TypeOf f Is frm_wait Then
                     Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If

@@ -27,17 +27,7 @@ Namespace XmlImport
             DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
             ' Names registered by earlier tests point at their own folders: this test's database replaces them.
             ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, DatabaseSetup.DBOrganisation)
-            Dim bll As New W23ACBLL.CompanyMaster
-            bll.Data_CompanyList.CompanyName = "Acme Private Limited"
-            bll.AddCompanyList()
-            bll.Data_Login.LoginName = "admin"
-            bll.Data_Login.LoginPassword = "secret"
-            bll.AddLogin()
-            bll.Data_CompanyMaster.CompanyCIN = "U12345MH2010PTC123456"
-            bll.AddCompanyMaster()
-            bll.AddRegisterofficeAdd()
-            bll.AddCorporateofficeAdd()
-            Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject()))
+            SavedCompany.Save(setFields:=Sub(bll) bll.Data_CompanyMaster.CompanyCIN = "U12345MH2010PTC123456")
             CLSCompny.c_CompId = 1
             Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
             m_Closer.Start()
