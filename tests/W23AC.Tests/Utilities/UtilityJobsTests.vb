@@ -43,7 +43,9 @@ Namespace Utilities
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If m_UnderTest.Contains(f) Then Continue For
+                If m_UnderTest.Contains(f) OrElse f.IsDisposed OrElse Not f.IsHandleCreated Then Continue For
+                ' A main window an earlier test left open asks before it closes: disposed instead.
+                If TypeOf f Is MdiMain Then f.Dispose() : Continue For
                 If TypeOf f Is frm_AdminPwd AndAlso m_AdminPassword IsNot Nothing AndAlso Not m_Typed.Contains(f) Then
                     m_Typed.Add(f)
                     Field(Of TextBox)(f, "tx_password").Text = m_AdminPassword
