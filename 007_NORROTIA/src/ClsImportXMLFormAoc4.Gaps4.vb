@@ -118,7 +118,11 @@ Partial Class ClsImportXMLFormAoc4
     Friend Function FunValidateImport(ByRef msg As String) As Boolean
         Return CheckLogin(msg)
     End Function
+    ' The audit results of the filing (SRO, auditor's qualifications, meeting), under the filing's year.
     Friend Sub FunWrite_AuditResult()
+        uploadFile = xmlRocApproval
+        flag = liFinYear
+        runThirdAOCTwoCombinedThree()
     End Sub
     ' The general information of the filing, under the filing's year.
     Friend Sub FunwriteGen()

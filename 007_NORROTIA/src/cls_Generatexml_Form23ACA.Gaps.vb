@@ -4,8 +4,10 @@
 Partial Class cls_Generatexml_Form23ACA
     Friend C_EURO As Object
     Friend C_PRES_DT As Object
-    Friend Function GetIsFix() As Object
-        Return Nothing
+    ' Whether the filing carries the financial figures: the GET_IsFic answer of the data (kept in _nIsFix).
+    Friend Function GetIsFix() As Boolean
+        _nIsFix = (GetDBValue("GET_IsFic") = "true")
+        Return _nIsFix
     End Function
     Friend GlobFlag As Object
     Friend GlobPAN As Object

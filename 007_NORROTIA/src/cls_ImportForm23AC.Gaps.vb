@@ -356,6 +356,7 @@ Partial Class cls_ImportForm23AC
                 tagBll.Data_finTag.FlagC1 = fact.GetAttribute("contextRef")
                 tagBll.Data_finTag.FrmType = CStr(formType)
                 tagBll.Data_finTag.FlagN1 = 1 ' a kept tag (FlagN1 0 asks the data layer to delete it)
+                tagBll.Data_finTag.ID = SavedTagId(fact.LocalName, CStr(formType), CInt(years(0)("FYear")), fact.GetAttribute("contextRef"))
                 tagBll.AddfinTag()
             End If
         Next
@@ -364,6 +365,20 @@ Partial Class cls_ImportForm23AC
             MessageBox.Show(CStr(wex.DatabaseError), MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
+    ' The id of the tag an earlier import saved for that element, form type, year (and context), 0 when
+    ' none: a re-import updates its rows (the data layer updates a tag with an id) instead of adding them again.
+    Private m_SavedTags As New Dictionary(Of Integer, DataTable)
+    Private Function SavedTagId(ByVal elementName As String, ByVal formType As String, ByVal fyear As Integer, ByVal contextRef As String) As Integer
+        If Not m_SavedTags.ContainsKey(fyear) Then
+            Dim ds As DataSet = New W23ACBLL.FinancialTag_BLL().GetData_Compare(fyear, CLSCompny.c_CompId)
+            m_SavedTags(fyear) = If(ds IsNot Nothing AndAlso ds.Tables.Count > 0, ds.Tables(0), Nothing)
+        End If
+        If m_SavedTags(fyear) Is Nothing Then Return 0
+        For Each r As DataRow In m_SavedTags(fyear).Rows
+            If NullToString(r("ElementName")) = elementName AndAlso NullToString(r("FrmType")) = formType AndAlso (contextRef Is Nothing OrElse NullToString(r("FlagC1")) = contextRef) Then Return CInt(r("ID"))
+        Next
+        Return 0
+    End Function
     Friend Sub SaveCompanyTagData(ByVal arg1 As Object)
     End Sub
     ' Writes the tags ReadTagData read as financial tags of the company worked on for the year chosen.
@@ -375,6 +390,7 @@ Partial Class cls_ImportForm23AC
             tagBll.Data_finTag.FYear = Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear
             tagBll.Data_finTag.FrmType = CStr(section)
             tagBll.Data_finTag.FlagN1 = 1
+            tagBll.Data_finTag.ID = SavedTagId(tag.Key, CStr(section), Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear, Nothing)
             tagBll.AddfinTag()
         Next
         Dim wex As BrasatiaException.BrasatiaException = BrasatiaException.BrasatiaException.getNewObject()

@@ -245,6 +245,10 @@ Namespace XmlImport
             Dim objImport As New cls_ImportForm23AC
             objImport.ImportProfitLoss()
             Pump(300)
+            ' A second import of the file updates the tags it saved (no duplicate rows).
+            m_PickFile = Fixture("ProfitLoss.xml")
+            Call New cls_ImportForm23AC().ImportProfitLoss()
+            Pump(300)
             Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'ProfitLoss' ORDER BY ID")
             Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
             Assert.Equal("Revenue", saved.Rows(0)(0))
@@ -283,6 +287,11 @@ Namespace XmlImport
             Dim saved = Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'")
             Assert.True(saved.Rows.Count = 1, String.Join("|", m_Messages))
             Assert.Equal("2023-03-31", saved.Rows(0)(0))
+            ' and its audit results: the auditor's qualifications with the directors' comments, the meeting.
+            Dim qualis = Rows("SELECT Auditorquali, dirbordreport FROM tblAuditor_report ORDER BY Id")
+            Assert.Equal(2, qualis.Rows.Count)
+            Assert.Equal("Provided this year", qualis.Rows(1)(1))
+            Assert.Equal("1", CStr(Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'MeetingHeld'").Rows(0)(0)))
             Assert.Contains("Successfully imported", m_Messages)
         End Sub
     End Class
