@@ -846,6 +846,12 @@ Partial Public Class MdiMain
         ObjImportWork = Nothing
     End Sub
 
+    ' Starts a session on the MCA portal (the McaHost setting) and asks for its captcha.
+    Private Sub MCALoginToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MCALoginToolStripMenuItem.Click
+        Dim login As New McaLogin()
+        login.StartLogin()
+    End Sub
+
 
     Private Sub Certificateofnottakeinc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CertificateofnottakeincMenuItem.Click
 

@@ -40,6 +40,7 @@ Namespace XmlImport
             Next
             NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1"
             If m_Host IsNot Nothing Then m_Host.Close()
+            If m_Portal IsNot Nothing Then m_Portal.Stop()
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
@@ -134,6 +135,7 @@ Namespace XmlImport
         ' The prefill host, on this machine by the McaHost setting, answers every request with the fixture.
         Private m_Host As Global.System.Net.HttpListener
         Private ReadOnly m_Requests As New List(Of String)
+        Private ReadOnly m_Paths As New List(Of String)
         Private Sub StartMcaHost()
             Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
             probe.Start()
@@ -173,6 +175,50 @@ Namespace XmlImport
             Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
             Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
             Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
+        End Sub
+
+        ' The portal on this machine (McaHost): a page for the session, an image for the captcha. A plain
+        ' socket answers, as the portal takes a POST without a body (HttpListener refuses it here).
+        Private m_Portal As Global.System.Net.Sockets.TcpListener
+        Private Sub StartPortal()
+            Dim listener As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
+            listener.Start()
+            m_Portal = listener
+            Dim captcha As Byte()
+            Using png As New IO.MemoryStream, bmp As New Drawing.Bitmap(60, 20)
+                bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
+                captcha = png.ToArray()
+            End Using
+            Dim server As New Threading.Thread(Sub()
+                                                   Do
+                                                       Using client = listener.AcceptTcpClient(), stream = client.GetStream()
+                                                           Dim reader As New StreamReader(stream)
+                                                           Dim path As String = reader.ReadLine().Split(" "c)(1)
+                                                           Do While reader.ReadLine() <> ""
+                                                           Loop
+                                                           m_Paths.Add(path)
+                                                           Dim body As Byte() = If(path.Contains("captcha"), captcha, Text.Encoding.ASCII.GetBytes("<html>menu</html>"))
+                                                           Dim head As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                                                           stream.Write(head, 0, head.Length)
+                                                           stream.Write(body, 0, body.Length)
+                                                       End Using
+                                                   Loop
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & CType(listener.LocalEndpoint, Global.System.Net.IPEndPoint).Port
+        End Sub
+
+        <Fact>
+        Public Sub McaLoginMenuStartsAPortalSessionAndAsksForTheCaptcha()
+            StartPortal()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            Dim item = DirectCast(GetType(MdiMain).GetProperty("MCALoginToolStripMenuItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), ToolStripMenuItem)
+            Assert.NotNull(item.OwnerItem)
+            item.PerformClick()
+            Pump(300)
+            Assert.Equal({"/DCAPortalWeb/dca/displayMainMenu.do", "/DCAPortalWeb/captcha/getCaptcha.do"}, m_Paths.ToArray())
+            Assert.Contains("DCA_Captcha Verification", m_Messages)
         End Sub
 
         ' Runs frm_multi_import on the files, as ImportMultiAoc_4 hands them over, with every row checked.
