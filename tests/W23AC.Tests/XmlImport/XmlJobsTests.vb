@@ -190,6 +190,7 @@ Namespace XmlImport
                 captcha = png.ToArray()
             End Using
             Dim server As New Threading.Thread(Sub()
+                                                   Try
                                                    Do
                                                        Using client = listener.AcceptTcpClient(), stream = client.GetStream()
                                                            Dim reader As New StreamReader(stream)
@@ -203,6 +204,8 @@ Namespace XmlImport
                                                            stream.Write(body, 0, body.Length)
                                                        End Using
                                                    Loop
+                                                   Catch ex As Global.System.Net.Sockets.SocketException ' stopped at the end of the test
+                                                   End Try
                                                End Sub) With {.IsBackground = True}
             server.Start()
             NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & CType(listener.LocalEndpoint, Global.System.Net.IPEndPoint).Port
