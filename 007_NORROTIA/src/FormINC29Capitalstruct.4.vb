@@ -41,22 +41,21 @@ Partial Public Class FormINC29Capitalstruct
     End Sub
 
     ''' <summary>
-    ''' The filter is built from the two Tags without quotes. For example, Tags 5 and 2 give
-    ''' "FIELD_ID = 5 and FIELD_Tag1 = 2", with the constant names replaced by their values. The
-    ''' Tags therefore only compare as literal values when they are numeric.
+    ''' The filter is built from the two Tags as quoted text, for example "FIELD_ID = '5' and
+    ''' FIELD_Tag1 = '2'", with the constant names replaced by their values (the columns hold text).
     ''' </summary>
     Private Sub BindData(ByVal mlabel As Label, ByVal mlabel1 As Label, ByVal mtext As TextBox)
         If myDataSet IsNot Nothing Then
             If myDataSet.Tables(TABLE_NAME) IsNot Nothing Then
                 Dim tmp() As DataRow
-                tmp = myDataSet.Tables(TABLE_NAME).Select(FIELD_ID & " = " & mlabel.Tag & " and " & FIELD_Tag1 & " = " & mlabel1.Tag & "")
+                tmp = myDataSet.Tables(TABLE_NAME).Select(FIELD_ID & " = '" & mlabel.Tag & "' and " & FIELD_Tag1 & " = '" & mlabel1.Tag & "'")
                 ' Only the first matching row is used. With no match, both the Text and the Tag of
                 ' the box stay as they were.
                 If tmp.Length > 0 Then
                     mtext.Text = DBApp.GetString(tmp(0).Item(FIELD_VALUE_NAME)).Trim
                     ' The Tag receives the row's id, or DEFAULT_ID when the column is null.
                     ' UpdateData reads this Tag back as the record Id.
-                    mtext.Tag = DBApp.IfNull(tmp(0).Item(FIELD_ID), DEFAULT_ID)
+                    mtext.Tag = DBApp.IfNull(tmp(0).Item("Id"), DEFAULT_ID)
                 End If
             End If
         End If
@@ -69,10 +68,10 @@ Partial Public Class FormINC29Capitalstruct
         If myDataSet IsNot Nothing Then
             If myDataSet.Tables(TABLE_NAME) IsNot Nothing Then
                 Dim tmp() As DataRow
-                tmp = myDataSet.Tables(TABLE_NAME).Select(FIELD_ID & " = " & mlabel.Tag)
+                tmp = myDataSet.Tables(TABLE_NAME).Select(FIELD_ID & " = '" & mlabel.Tag & "'")
                 If tmp.Length > 0 Then
                     mtext.Text = DBApp.GetString(tmp(0).Item(FIELD_VALUE_NAME)).Trim
-                    mtext.Tag = DBApp.IfNull(tmp(0).Item(FIELD_ID), DEFAULT_ID)
+                    mtext.Tag = DBApp.IfNull(tmp(0).Item("Id"), DEFAULT_ID)
                 End If
             End If
         End If
@@ -85,6 +84,7 @@ Partial Public Class FormINC29Capitalstruct
     Private Sub UpdateData(ByVal mlabel As Label, ByVal mlabel1 As Label, ByVal mtext As TextBox)
         notApp_BLL.Data_FormINC.Id = CLng(DBApp.IfNull(mtext.Tag, DEFAULT_ID))
         notApp_BLL.Data_FormINC.DataInput = mtext.Text
+        notApp_BLL.Data_FormINC.Fyear = FinYear
 
         notApp_BLL.Data_FormINC.TagValue = mlabel.Tag
         notApp_BLL.Data_FormINC.Tagvalue1 = mlabel1.Tag
@@ -98,6 +98,7 @@ Partial Public Class FormINC29Capitalstruct
     Private Sub UpdateData(ByVal mlabel As Label, ByVal mtext As TextBox)
         notApp_BLL.Data_FormINC.Id = CLng(DBApp.IfNull(mtext.Tag, DEFAULT_ID))
         notApp_BLL.Data_FormINC.DataInput = mtext.Text
+        notApp_BLL.Data_FormINC.Fyear = FinYear
 
         notApp_BLL.Data_FormINC.TagValue = mlabel.Tag
 

@@ -15,10 +15,17 @@ Partial Class FormINC29Capitalstruct
             Return args(0)
         End Function
     End Class
-    Private DEFAULT_ID As Object
-    Private FIELD_Tag1 As Object
-    Private FIELD_VALUE_NAME As Object
+    ' The row id of a box not yet saved, and the Tbl_27INC columns that hold a cell's keys and value.
+    Private DEFAULT_ID As Object = 0
+    Private FIELD_Tag1 As Object = "Tagvalue1"
+    Private FIELD_VALUE_NAME As Object = "DataInput"
+    ' Reloads the rows saved for the company worked on and the year chosen.
     Private Sub GetData()
+        myDataSet = New W23ACBLL.FormNoINC_BLL().GetFrom_INC29(_initiator)
+        If Not myDataSet.Tables.Contains(TABLE_NAME) Then Exit Sub
+        For Each r As DataRow In myDataSet.Tables(TABLE_NAME).Select("Fyear <> " & FinYear)
+            myDataSet.Tables(TABLE_NAME).Rows.Remove(r)
+        Next
     End Sub
     Private Function GetJenisPerusahaan() As Object
         Return Nothing
@@ -26,23 +33,25 @@ Partial Class FormINC29Capitalstruct
     ' The two kinds of company whose capital (A) or shares not issued (B) have a limit.
     Private Const JENIS_PERUSAHAAN_A As String = "A"
     Private Const JENIS_PERUSAHAAN_B As String = "B"
-    Private LabelBanyaknyaSaham As Object
-    Private LabelBentukAset As Object
-    Private LabelJumlahModal As Object
-    Private LabelJumlahPenyertaan As Object
-    Private LabelModalDasar As Object
-    Private LabelModalDisetor As Object
-    Private LabelModalDitempatkan As Object
-    Private LabelModalyangDisetorOlehPemilikpenuhi As Object
-    Private LabelNominalPenyertaan As Object
-    Private LabelNominalPerLembarSaham As Object
-    Private LabelPenyertaanDasar As Object
-    Private LabelPenyertaanDitempatkan As Object
-    Private LabelSahamPenyertaan As Object
-    Private LabelSahamyangdiperdagangkandipasar As Object
-    Private LabelTotalModal As Object
-    Private LabelTotalPenyertaan As Object
-    Private LabelvolumeSahamtidakditerbitkan As Object
+    ' The row and column labels of the capital grid: their Tags are the numeric keys BindData and
+    ' UpdateData store under TagValue/Tagvalue1.
+    Private LabelBanyaknyaSaham As New Label With {.Tag = 1}
+    Private LabelBentukAset As New Label With {.Tag = 2}
+    Private LabelJumlahModal As New Label With {.Tag = 3}
+    Private LabelJumlahPenyertaan As New Label With {.Tag = 4}
+    Private LabelModalDasar As New Label With {.Tag = 5}
+    Private LabelModalDisetor As New Label With {.Tag = 6}
+    Private LabelModalDitempatkan As New Label With {.Tag = 7}
+    Private LabelModalyangDisetorOlehPemilikpenuhi As New Label With {.Tag = 8}
+    Private LabelNominalPenyertaan As New Label With {.Tag = 9}
+    Private LabelNominalPerLembarSaham As New Label With {.Tag = 10}
+    Private LabelPenyertaanDasar As New Label With {.Tag = 11}
+    Private LabelPenyertaanDitempatkan As New Label With {.Tag = 12}
+    Private LabelSahamPenyertaan As New Label With {.Tag = 13}
+    Private LabelSahamyangdiperdagangkandipasar As New Label With {.Tag = 14}
+    Private LabelTotalModal As New Label With {.Tag = 15}
+    Private LabelTotalPenyertaan As New Label With {.Tag = 16}
+    Private LabelvolumeSahamtidakditerbitkan As New Label With {.Tag = 17}
     ' The messages of CheckMod's checks and of a save that succeeded.
     Private Const MSG_BENTUK_ASET_MELEBIHI As String = "Shares paid up in the form of assets should not exceed the shares not issued."
     Private Const MSG_MODAL_DISETOR_MELEBIHI As String = "Participation amount paid up should not exceed the capital paid up."
@@ -58,10 +67,10 @@ Partial Class FormINC29Capitalstruct
     Friend NotInheritable Class NCSbmain
         Public Shared Action As Object
     End Class
-    ' A table name the code hides: a plain stand-in holding "".
-    Private TABLE_NAME As String = ""
-    Private TextBanyaknyaSahamDisetor As Object
-    Private TextNominalSahamDisetor As Object
+    ' The table of GetFrom_INC29 that holds the cells.
+    Private TABLE_NAME As String = "Tbl_27INC"
+    Private TextBanyaknyaSahamDisetor As New WebControl.WebTextBox
+    Private TextNominalSahamDisetor As New WebControl.WebTextBox
     Friend WithEvents WebTextBox12 As New WebControl.WebTextBox
     Friend WithEvents WebTextBox2 As New WebControl.WebTextBox
     Friend WithEvents WebTextBox28 As New WebControl.WebTextBox

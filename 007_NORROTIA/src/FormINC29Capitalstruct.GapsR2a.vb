@@ -1,5 +1,4 @@
-' Names that the pieces of this class use and no piece declares, written from their callers. They hold
-' table and column names the code hides: plain stand-ins holding "".
+' The Tbl_27INC column that holds a cell's row key.
 Partial Public Class FormINC29Capitalstruct
-    Private Const FIELD_ID As String = ""
+    Private Const FIELD_ID As String = "TagValue"
 End Class

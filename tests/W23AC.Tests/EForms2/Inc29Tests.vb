@@ -66,13 +66,25 @@ Namespace EForms2
             Assert.Single(m_Closed)
         End Sub
         <Fact>
-        Public Sub CapitalStructureCheckAsksForTheCapital()
+        Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYear()
             Dim f As New FormINC29Capitalstruct
             f.SendOption()
             Open(f)
             Member(Of Button)(f, "ButtonSimpan").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please enter the capital."))
+            Member(Of TextBox)(f, "txtBanyaknyaSahamBermodal").Text = "100"
+            Member(Of TextBox)(f, "TextJumlahNominalPerLembarSaham").Text = "10"
+            Member(Of Button)(f, "ButtonSimpan").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Record saved successfully."))
+            Dim saved = Rows("SELECT TagValue, Tagvalue1, DataInput FROM Tbl_27INC WHERE Fyear = 2023")
+            Assert.Equal(21, saved.Rows.Count)
+            Assert.Equal("1000", CStr(saved.Select("TagValue = '15'")(0)("DataInput")))
+            ' A second save updates the same rows.
+            Member(Of Button)(f, "ButtonSimpan").PerformClick()
+            Pump()
+            Assert.Equal(21, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
         End Sub
         <Fact>
         Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
