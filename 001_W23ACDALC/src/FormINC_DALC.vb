@@ -1044,6 +1044,9 @@ Public Class FormINC_DALC
                 ' spaces in the source text are part of the string passed on.
                 i = ParamList.Add("Tbl_SubscrAddress  ")
                 i = Tabld.Add("Tbl_SubscrOffAddress")
+                ' The subscriber list: name, category, CIN and id in the columns the list reads.
+                i = ParamList.Add("SELECT Categary, bodycorporate, CIN, Id FROM Tbl_Subscriber")
+                i = Tabld.Add("MultipleName")
                 ComObj.CommandType = CommandType.TableDirect
                 ds = Connection.GetDataSet(ComObj, ParamList, Tabld)
 

@@ -30,8 +30,8 @@ Partial Public Class FrmNonIndividual
 
         ListView_Sub.Items.Clear()
         Dim lvi As System.Windows.Forms.ListViewItem
-        ' The list is read once from the company's saved entries.
-        If ds_Sub Is Nothing Then ds_Sub = New W23ACBLL.FormNoINC_BLL().GetFrom_allNomination(CLSCompny.c_CompId)
+        ' The list is read again from the company's saved entries, so an added or deleted one shows.
+        ds_Sub = New W23ACBLL.FormNoINC_BLL().GetFrom_allNomination(CLSCompny.c_CompId)
 
         ' If the DataSet has no "MultipleName" table, the list is left empty after the Clear
         ' above.

@@ -95,6 +95,9 @@ Namespace EForms2
             Member(Of Button)(f, "btnAddSubscriber").PerformClick()
             Pump()
             Assert.Equal("Beta Ltd", CStr(Rows("SELECT bodycorporate FROM Tbl_Subscriber").Rows(0)(0)))
+            Dim listed = Member(Of ListView)(f, "ListView_Sub").Items
+            Assert.Equal("Beta Ltd", listed(0).Text)
+            Assert.Equal("1", listed(0).SubItems(3).Text)
             Member(Of Button)(f, "btnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
