@@ -22,16 +22,33 @@ Partial Class ClsPrintRtf
         Return String.Join(", ", parts)
     End Function
     Friend NotInheritable Class modReadRtf
-        Public Shared Function CopyRtf(ParamArray args() As Object) As String
-            Return ""
+        ' The cells of the row Wgetcell read last, which Wsetcell writes into.
+        Private Shared s_Cells As New ArrayList
+        ''' <summary>The tree to save is the filled tree.</summary>
+        Public Shared Sub CopyRtf(ByRef target As Net.Sgoliver.NRtfTree.Core.RtfTree, ByVal source As Net.Sgoliver.NRtfTree.Core.RtfTree)
+            target = source
+        End Sub
+        ''' <summary>The texts of the cells of the table row that the \row node ends (from its \trowd), in order.</summary>
+        Public Shared Function Wgetcell(ByVal rowEnd As Net.Sgoliver.NRtfTree.Core.RtfTreeNode) As ArrayList
+            Dim sibs = rowEnd.ParentNode.ChildNodes
+            Dim i As Integer = sibs.IndexOf(rowEnd)
+            While i > 0 AndAlso Not (sibs(i).NodeType = Net.Sgoliver.NRtfTree.Core.RtfNodeType.Keyword AndAlso sibs(i).NodeKey = "trowd")
+                i -= 1
+            End While
+            s_Cells = NRtfTreeUtil.GetAllCellsInRow(sibs(i))
+            Dim texts As New ArrayList
+            For Each c As NRtfTreeUtil.RtfCell In s_Cells
+                texts.Add(c.Text)
+            Next
+            Return texts
         End Function
-        Public Shared Function Wgetcell(ParamArray args() As Object) As ArrayList
-            Return New ArrayList
-        End Function
+        ''' <summary>Writes the value into the cell of the row last read whose text was given (the last such cell).</summary>
+        Public Shared Sub Wsetcell(ByVal cellText As Object, ByVal value As Object)
+            For i As Integer = s_Cells.Count - 1 To 0 Step -1
+                If CType(s_Cells(i), NRtfTreeUtil.RtfCell).Text = CStr(cellText) Then NRtfTreeUtil.InsertText(s_Cells(i), value) : Exit Sub
+            Next
+        End Sub
         Public Shared Function Wmid(ParamArray args() As Object) As String
-            Return ""
-        End Function
-        Public Shared Function Wsetcell(ParamArray args() As Object) As String
             Return ""
         End Function
     End Class

@@ -44,7 +44,7 @@ Namespace Net.Sgoliver.NRtfTree.Core
             ChildNodes.Add(node)
         End Sub
 
-        ''' <summary>Every keyword or control-symbol node below this one whose name is the one given, in document order.</summary>
+        ''' <summary>Every keyword or control-symbol node below this one whose name is the one given (in any case: "Row" finds \row), in document order.</summary>
         Public Function SelectNodes(ByVal keyword As String) As RtfTreeNodeCollection
             Dim found As New RtfTreeNodeCollection
             Collect(keyword, found)
@@ -53,7 +53,7 @@ Namespace Net.Sgoliver.NRtfTree.Core
 
         Private Sub Collect(ByVal keyword As String, ByVal found As RtfNodeCollection)
             For Each c As RtfTreeNode In ChildNodes
-                If (c.NodeType = RtfNodeType.Keyword OrElse c.NodeType = RtfNodeType.Control) AndAlso c.NodeKey = keyword Then found.Add(c)
+                If (c.NodeType = RtfNodeType.Keyword OrElse c.NodeType = RtfNodeType.Control) AndAlso String.Equals(c.NodeKey, keyword, StringComparison.OrdinalIgnoreCase) Then found.Add(c)
                 c.Collect(keyword, found)
             Next
         End Sub

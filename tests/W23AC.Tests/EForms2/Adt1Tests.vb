@@ -44,6 +44,10 @@ Namespace EForms2
             print.GetBookMarklist("Accountant")
             print.GetBookMarklist("AppAuditor")
             Assert.Empty(m_Closed)
+            ' A row is filled by the label in its second cell; the value goes into its last cell.
+            Dim saved = Path.Combine(m_Folder, "filled.rtf")
+            print.AddValueWithCtrl(New Hashtable From {{"Name of the company", "Acme Ltd"}}, Path.Combine(print.rtfpath, "Accountant"), saved)
+            Assert.Contains("CompanyName\cell Acme Ltd\cell", File.ReadAllText(saved))
         End Sub
     End Class
 End Namespace
