@@ -5098,11 +5098,6 @@ CREATE TABLE [word_doc] (
   [FYear] INT DEFAULT 0
 );
 
-CREATE TABLE [YearMaster] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [fromdate] DATETIME
-);
-
 -- CompanyPeople
 -- The companies under the names the company list reads (frm_CompMasterList).
 CREATE VIEW [CompanyMain] AS SELECT id AS Id, id AS CompanyId, CompanyName, DisplayName AS UniqueName, NULL AS GroupId FROM comaster;
@@ -5119,6 +5114,11 @@ CREATE TABLE [Tbl_MstrForm_INC] (
 );
 
 
+-- The year rows the start and end of a financial year are read from (GetDataFyearDate): for each year
+-- (April to March, named by its first year, id) a 'From Date' and a 'To Date' row, the date as yyyyMMdd.
+CREATE VIEW [YearMaster] AS WITH RECURSIVE [y]([id]) AS (SELECT 1950 UNION ALL SELECT [id] + 1 FROM [y] WHERE [id] < 2100)
+SELECT [id], date([id] || '-04-01') AS [fromdate], 'From Date' AS [name], [id] * 10000 + 401 AS [value] FROM [y]
+UNION ALL SELECT [id], date([id] || '-04-01'), 'To Date', ([id] + 1) * 10000 + 331 FROM [y];
 -- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
 CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
 CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];

@@ -18,18 +18,25 @@ Namespace EForms2
         End Function
 
         <Fact>
-        Public Sub DebenturesTransferSavesAnUndatedRowForTheYearAndShowsItAgain()
+        Public Sub DebenturesTransferSavesADatedRowForTheYearAndShowsItAgain()
             Dim f = OpenDebentures()
             Dim sheet = Member(Of Object)(f, "AxSpreadsheet1").ActiveSheet
+            ' A date after the year chosen (April 2023 to March 2024) is refused.
+            sheet.Range("B26").Value = "2024-04-01"
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Greater than End Balance Sheet Date"))
+            sheet.Range("B26").Value = "2024-03-31"
             sheet.Range("D26").Value = "11002001"
             sheet.Range("J26").Value = "10"
             sheet.Range("L26").Value = "Ram"
             Field(Of Button)(f, "btn_save").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("saved succesfully"))
-            Dim saved = Rows("SELECT FlagN1, Numofshare FROM tbl_FormMGT7_Debenture")
+            Dim saved = Rows("SELECT FlagN1, Regdate FROM tbl_FormMGT7_Debenture")
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal(2023L, CLng(saved.Rows(0)("FlagN1")))
+            Assert.Equal(20240331L, CLng(saved.Rows(0)("Regdate")))
             f.Close()
 
             ' Reopened, the saved answers choose the sheet again and it shows the saved row.
