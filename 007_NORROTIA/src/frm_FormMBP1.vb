@@ -103,9 +103,12 @@ Public Class frm_FormMBP1
         wait = New frm_wait
         wait.Show()
         System.Windows.Forms.Application.DoEvents()
+        ' The notice to show, kept apart: a single director is selected by FillDirectorNames, whose
+        ' change handler starts a new notice (_FormMBP1_ID = 0).
+        Dim formMBP1Id As Integer = _FormMBP1_ID
         Getdirectornames()
         FillDirectorNames()
-        getdatavalues(_FormMBP1_ID)
+        getdatavalues(formMBP1Id)
         ' Only the first combo entry gets online prefill. FillDirectorNames selects index 0 by
         ' itself when exactly one director exists.
         If Me.cmb_NameOfDir.SelectedIndex = 0 Then
@@ -409,6 +412,7 @@ Public Class frm_FormMBP1
     ''' _FormMBP1_ID field, which callers set before calling.
     ''' </summary>
     Private Sub getdatavalues(ByVal FormMBP1_ID As Integer)
+        _FormMBP1_ID = FormMBP1_ID
         _FormMBP1BLL = New W23ACBLL.FormMBP1_BLL
         _ds_FormMBP1 = _FormMBP1BLL.GetData_FormMBP1(CompanyID, _tit, _FormMBP1_ID)
         _ds_data = _FormMBP1BLL.GetData(CompanyID, _formid)

@@ -8,10 +8,10 @@ Namespace EForms2
         Inherits EFormTestBase
 
         <Fact>
-        Public Sub Mbp1ListsTheDirectorsSavesForTheYearAndShowsTheNoticeAgain()
+        Public Sub Mbp1ListsTheSingleDirectorSavesForTheYearAndShowsTheNoticeAgain()
             Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb"))
                 con.Open()
-                Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao'), ('07654321', 'Vijay', 'Iyer')", con)
+                Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')", con)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -21,8 +21,8 @@ Namespace EForms2
             f.Sendoption("ITR_FORM1A", 0)
             Open(f)
             Dim director = Member(Of WebControl.WebCombo)(f, "cmb_NameOfDir")
-            Assert.Equal(2, director.Items.Count)
-            director.SelectedIndex = 0
+            Assert.Equal(1, director.Items.Count)
+            Assert.Equal(0, director.SelectedIndex)
             Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Beta Private Limited", "U12345MH2010PTC012345", "Director", "01-Apr-2023", Nothing, "")
             Member(Of TextBox)(f, "txt_Place").Text = "Mumbai"
             Member(Of DateTimePicker)(f, "dtp_Date").Checked = True
