@@ -44,19 +44,21 @@ Partial Class Frm_ShareHolding
     End Function
     Private ConnImage As Object
     Private ConstANT_OTHERSNAME As Object
+    ' The layout of the holders' sheet (xlSheetCont) that its checks and option dialog read: a header
+    ' row, the rows below it, the option column, the checked columns and the 16-character limit.
     Friend NotInheritable Class DBFigures
-        Public Shared FIGURE_HeaderRow As Object
-        Public Shared FIGURE_OptionCol As Object
-        Public Shared FIGURE_FirstRow As Object
-        Public Shared FIGURE_16 As Object
+        Public Shared FIGURE_HeaderRow As Object = 1
+        Public Shared FIGURE_OptionCol As Object = 1
+        Public Shared FIGURE_FirstRow As Object = 2
+        Public Shared FIGURE_16 As Object = 16
     End Class
     Friend NotInheritable Class DBTags
-        Public Shared tSY6B5Y As Object
-        Public Shared tSY6B5Z As Object
-        Public Shared tSY6Option As Object
-        Public Shared tSY6AA As Object
-        Public Shared tSY6AACol As Object
-        Public Shared tSA1459 As Object
+        Public Shared tSY6B5Y As Object = "C"
+        Public Shared tSY6B5Z As Object = "D"
+        Public Shared tSY6Option As Object = "SY6Option"
+        Public Shared tSY6AA As Object = "A2"
+        Public Shared tSY6AACol As Object = "A"
+        Public Shared tSA1459 As Object = "B"
     End Class
     ' The company worked on, for which the rows are saved.
     Private ReadOnly Property DatabaseDefault As Integer
