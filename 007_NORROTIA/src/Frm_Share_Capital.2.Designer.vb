@@ -1539,41 +1539,42 @@ Partial Class Frm_Share_Capital
         Me.Controls.Add(Me.DataGridView1)
         Me.DataGridView2 = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DataGridView2)
-        Me.lblNoofAuthorised = New System.Windows.Forms.Label()
+        ' The row and section labels of the share capital figures: their Tags make the keys (TagId) the figures are saved under.
+        Me.lblNoofAuthorised = New System.Windows.Forms.Label() With {.Tag = "NoOfAuthorisedShares"}
         Me.Controls.Add(Me.lblNoofAuthorised)
-        Me.Lbl_MGT71_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT71_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare1"}
         Me.Controls.Add(Me.Lbl_MGT71_Share_Margin)
-        Me.Lbl_MGT72_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT72_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare2"}
         Me.Controls.Add(Me.Lbl_MGT72_Share_Margin)
-        Me.Lbl_MGT73_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT73_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare3"}
         Me.Controls.Add(Me.Lbl_MGT73_Share_Margin)
-        Me.Lbl_MGT74_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT74_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare4"}
         Me.Controls.Add(Me.Lbl_MGT74_Share_Margin)
-        Me.Lbl_MGT75_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT75_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare5"}
         Me.Controls.Add(Me.Lbl_MGT75_Share_Margin)
-        Me.Lbl_MGT76_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT76_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare6"}
         Me.Controls.Add(Me.Lbl_MGT76_Share_Margin)
-        Me.Lbl_MGT77_Share_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT77_Share_Margin = New System.Windows.Forms.Label() With {.Tag = "EquityShare7"}
         Me.Controls.Add(Me.Lbl_MGT77_Share_Margin)
-        Me.Lbl_MGT7_Pref1_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT7_Pref1_Margin = New System.Windows.Forms.Label() With {.Tag = "PreferenceShare1"}
         Me.Controls.Add(Me.Lbl_MGT7_Pref1_Margin)
-        Me.Lbl_MGT7_Pref2_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT7_Pref2_Margin = New System.Windows.Forms.Label() With {.Tag = "PreferenceShare2"}
         Me.Controls.Add(Me.Lbl_MGT7_Pref2_Margin)
-        Me.Lbl_MGT7_Pref3_Margin = New System.Windows.Forms.Label()
+        Me.Lbl_MGT7_Pref3_Margin = New System.Windows.Forms.Label() With {.Tag = "PreferenceShare3"}
         Me.Controls.Add(Me.Lbl_MGT7_Pref3_Margin)
-        Me.lblAuthorisedCapital = New System.Windows.Forms.Label()
+        Me.lblAuthorisedCapital = New System.Windows.Forms.Label() With {.Tag = "_AuthorisedCapital"}
         Me.Controls.Add(Me.lblAuthorisedCapital)
-        Me.lblIssuedCapital = New System.Windows.Forms.Label()
+        Me.lblIssuedCapital = New System.Windows.Forms.Label() With {.Tag = "_IssuedCapital"}
         Me.Controls.Add(Me.lblIssuedCapital)
-        Me.lblSubscribedPaidupCapital = New System.Windows.Forms.Label()
+        Me.lblSubscribedPaidupCapital = New System.Windows.Forms.Label() With {.Tag = "_SubscribedPaidupCapital"}
         Me.Controls.Add(Me.lblSubscribedPaidupCapital)
-        Me.lblCallsInArrears = New System.Windows.Forms.Label()
+        Me.lblCallsInArrears = New System.Windows.Forms.Label() With {.Tag = "_CallsInArrears"}
         Me.Controls.Add(Me.lblCallsInArrears)
-        Me.lblCallsPaid = New System.Windows.Forms.Label()
+        Me.lblCallsPaid = New System.Windows.Forms.Label() With {.Tag = "_CallsPaid"}
         Me.Controls.Add(Me.lblCallsPaid)
-        Me.lblTotalConsisting = New System.Windows.Forms.Label()
+        Me.lblTotalConsisting = New System.Windows.Forms.Label() With {.Tag = "_TotalConsisting"}
         Me.Controls.Add(Me.lblTotalConsisting)
-        Me.lblSharesToBeIssued = New System.Windows.Forms.Label()
+        Me.lblSharesToBeIssued = New System.Windows.Forms.Label() With {.Tag = "_SharesToBeIssued"}
         Me.Controls.Add(Me.lblSharesToBeIssued)
         Me.txtNoofAuthorised_D1 = New System.Windows.Forms.TextBox()
         Me.Controls.Add(Me.txtNoofAuthorised_D1)

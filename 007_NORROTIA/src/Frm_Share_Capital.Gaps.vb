@@ -41,7 +41,9 @@ Partial Class Frm_Share_Capital
     End Sub
     Private Sub FillPreferenceShares()
     End Sub
+    ' The year key the saved figures carry (lng_id): the reporting year.
     Private Sub Formload()
+        lng_id = Year(ngay_bao_cao)
     End Sub
     Private Fyear As Object
     Private FyearBack As Object
@@ -140,7 +142,12 @@ Partial Class Frm_Share_Capital
     Private idxContentMGT71 As Object
     Private keyCollumn As Object
     Private m_rm As Object
-    Private ngay_bao_cao As Object
+    ' The reporting date: the start of the financial year worked on.
+    Private ReadOnly Property ngay_bao_cao As Date
+        Get
+            Return New Date(FinYear, 4, 1)
+        End Get
+    End Property
     ''' <summary>The value, or the default when it is Nothing or DBNull.</summary>
     Private Function subchknull(ByVal p1 As Object, Optional ByVal p2 As Object = Nothing) As Object
         If p1 Is Nothing OrElse IsDBNull(p1) Then Return p2

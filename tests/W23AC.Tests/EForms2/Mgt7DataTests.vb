@@ -65,5 +65,17 @@ Namespace EForms2
             Pump()
             Assert.DoesNotContain(m_Closed, Function(m) m.Contains("Please select director name."))
         End Sub
+        <Fact>
+        Public Sub ShareCapitalSavesItsFiguresForTheYear()
+            Dim f As New Frm_Share_Capital
+            f.Sendopetion()
+            Open(f)
+            Member(Of TextBox)(f, "txtNoofAuthorised_D1").Text = "1000"
+            Member(Of Button)(f, "BtnSave").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT Fyear, DataInput FROM frmMGT7 WHERE TagId = 'NoOfAuthorisedShares'")
+            Assert.Equal("1000", CStr(saved.Rows(0)("DataInput")))
+            Assert.Equal(2023L, CLng(saved.Rows(0)("Fyear")))
+        End Sub
     End Class
 End Namespace
