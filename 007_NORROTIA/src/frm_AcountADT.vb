@@ -371,7 +371,9 @@ Public Class frm_AcountADT
             End Try
         End If
         Dim prints As New ClsPrintRtf
-        prints.LoadRptInFrm(rtfpath & samplerptname, tempfile)
+        ' The sample is read from this form's template folder.
+        prints.rtfpath = rtfpath
+        prints.LoadRptInFrm(samplerptname, tempfile)
         If System.IO.File.Exists(Application.StartupPath & "\Temp\" & tempfile) = True Then
             Try
                 textboxEntred()

@@ -49,5 +49,23 @@ Namespace EForms2
             print.AddValueWithCtrl(New Hashtable From {{"Name of the company", "Acme Ltd"}}, Path.Combine(print.rtfpath, "Accountant"), saved)
             Assert.Contains("CompanyName\cell Acme Ltd\cell", File.ReadAllText(saved))
         End Sub
+
+        <Fact>
+        Public Sub AccountantChecklistFillsTheShippedAdt1Sample()
+            ' The screen reads its sample beside the program that runs it (here the test runner).
+            Dim samples = Path.Combine(Application.StartupPath, "Templates", "DEF")
+            Directory.CreateDirectory(samples)
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates", "DEF", "smplADT1.rtf"), Path.Combine(samples, "smplADT1.rtf"), True)
+            Dim folder = Path.Combine(Application.StartupPath, "PrintformatXBRL", "XBRLUsingRegistrationForm")
+            Dim f As New frm_AcountADT
+            m_UnderTest.Add(f)
+            Dim print As New ClsPrintRtf With {.rtfpath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PrintformatXBRL")}
+            f.SendOption(print.GetBookMarklist("Accountant"), New ArrayList)
+            Pump()
+            Assert.Empty(m_Closed)
+            Dim filled = Directory.GetFiles(folder, "*A1.doc")
+            Assert.Contains("WorkingPeriod", File.ReadAllText(Assert.Single(filled)))
+            File.Delete(filled(0))
+        End Sub
     End Class
 End Namespace

@@ -63,9 +63,10 @@ Namespace My.Resources
                 Return ""
             End Get
         End Property
+        ' The ADT-1 sample that frm_AcountADT previews (shipped under Templates\DEF).
         Friend ReadOnly Property smplADT1() As String
             Get
-                Return ""
+                Return "smplADT1.rtf"
             End Get
         End Property
         Friend ReadOnly Property cpc() As String
