@@ -69,9 +69,47 @@ Partial Class Frm_Share_Capital
     Private LINK As Object
     Private Sub LoadPreviousYear()
     End Sub
+    ''' <summary>Shows the saved figures of the year in their boxes, under the keys savetoformcontxbrl saves them with.</summary>
     Private Sub LoadValues()
+        LoadFigure(lblNoofAuthorised.Tag.ToString, txtNoofAuthorised_D1)
+        LoadFigure(Lbl_MGT71_Share_Margin.Tag.ToString & lblAuthorisedCapital.Tag.ToString, txtNominalValue_of_Each_Share_D2)
+        LoadFigure(Lbl_MGT72_Share_Margin.Tag.ToString & lblAuthorisedCapital.Tag.ToString, txtShare_Capital_Total_D3)
+        LoadFigure(Lbl_MGT73_Share_Margin.Tag.ToString & lblAuthorisedCapital.Tag.ToString, txtNicCode_D4)
+        LoadFigure(Lbl_MGT71_Share_Margin.Tag.ToString & lblIssuedCapital.Tag.ToString, txtNumberofItsued_D5)
+        LoadFigure(Lbl_MGT72_Share_Margin.Tag.ToString & lblIssuedCapital.Tag.ToString, txtNumberOfEachShare_D6)
+        LoadFigure(Lbl_MGT73_Share_Margin.Tag.ToString & lblIssuedCapital.Tag.ToString, txtShareCaptialTota_D7)
+        LoadFigure(Lbl_MGT71_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNICCode_D8)
+        LoadFigure(Lbl_MGT72_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNumberofIssuedandpaidup_D9)
+        LoadFigure(Lbl_MGT73_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNumberOfEachShare_D10)
+        LoadFigure(Lbl_MGT74_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtShareCaptialTota_D11)
+        LoadFigure(Lbl_MGT75_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNICCode_D12)
+        LoadFigure(Lbl_MGT76_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNumberofIssuedandSubcribed_D13)
+        LoadFigure(Lbl_MGT77_Share_Margin.Tag.ToString & lblSubscribedPaidupCapital.Tag.ToString, txtNumberOfEachShare_D14)
+        LoadFigure(Lbl_MGT7_Pref1_Margin.Tag.ToString & lblCallsInArrears.Tag.ToString, txtShareCaptialTota_D15)
+        LoadFigure(Lbl_MGT7_Pref2_Margin.Tag.ToString & lblCallsInArrears.Tag.ToString, txtNICCode_D16)
+        LoadFigure(Lbl_MGT7_Pref3_Margin.Tag.ToString & lblCallsInArrears.Tag.ToString, txtNumberofSubcribedCallsPaid_D17)
+        LoadFigure(Lbl_MGT7_Pref1_Margin.Tag.ToString & lblCallsPaid.Tag.ToString, txtNumberOfEachShare_D18)
+        LoadFigure(Lbl_MGT7_Pref2_Margin.Tag.ToString & lblCallsPaid.Tag.ToString, txtShareCaptialTota_D19)
+        LoadFigure(Lbl_MGT7_Pref3_Margin.Tag.ToString & lblCallsPaid.Tag.ToString, txtNICCode_D20)
+        LoadFigure(Lbl_MGT7_Pref1_Margin.Tag.ToString & lblTotalConsisting.Tag.ToString, txtNumberofRQ_D21)
+        LoadFigure(Lbl_MGT7_Pref2_Margin.Tag.ToString & lblTotalConsisting.Tag.ToString, txtNumberOfEachShare_D22)
+        LoadFigure(Lbl_MGT7_Pref3_Margin.Tag.ToString & lblTotalConsisting.Tag.ToString, txtShareCaptialTota_D23)
+        LoadFigure(Lbl_MGT7_Pref1_Margin.Tag.ToString & lblSharesToBeIssued.Tag.ToString, txtNICCode_D24)
+        LoadFigure(Lbl_MGT7_Pref2_Margin.Tag.ToString & lblSharesToBeIssued.Tag.ToString, txtSharestobeReorisedent_D25)
+        LoadFigure(Lbl_MGT7_Pref3_Margin.Tag.ToString & lblSharesToBeIssued.Tag.ToString, txtNumberOfEachShare_D26)
     End Sub
+    ''' <summary>One box from the year's FormMGT7 rows: the value, and the row id in its Tag (so a later save updates it).</summary>
+    Private Sub LoadFigure(ByVal strTagid As String, ByVal txt As TextBox)
+        If DataSet Is Nothing OrElse Not DataSet.Tables.Contains("FormMGT7") Then Exit Sub
+        Dim rows() As DataRow = DataSet.Tables("FormMGT7").Select("TagId = '" & strTagid.Replace("'", "''") & "'")
+        If rows.Length = 0 Then Exit Sub
+        txt.Text = CStr(subchknull(rows(0)("DataInput"), ""))
+        txt.Tag = rows(0)("Id")
+    End Sub
+    ' After a save the year's figures are read again, with their row ids.
     Private Sub ReloadData()
+        init()
+        LoadValues()
     End Sub
     Private Sub SaveEquityShares()
     End Sub

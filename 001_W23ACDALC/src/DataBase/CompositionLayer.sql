@@ -2048,10 +2048,6 @@ CREATE TABLE [FormMBP1_2] (
   [DelFlag] DOUBLE DEFAULT 0
 );
 
-CREATE TABLE [FormMGT7] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT
-);
-
 CREATE TABLE [FormMGT7_FIIdtl] (
   [id] INTEGER PRIMARY KEY AUTOINCREMENT
 );
@@ -5119,6 +5115,8 @@ CREATE TABLE [Tbl_MstrForm_INC] (
 CREATE VIEW [YearMaster] AS WITH RECURSIVE [y]([id]) AS (SELECT 1950 UNION ALL SELECT [id] + 1 FROM [y] WHERE [id] < 2100)
 SELECT [id], date([id] || '-04-01') AS [fromdate], 'From Date' AS [name], [id] * 10000 + 401 AS [value] FROM [y]
 UNION ALL SELECT [id], date([id] || '-04-01'), 'To Date', ([id] + 1) * 10000 + 331 FROM [y];
+-- The MGT-7 figures (entity FormMGT7, table frmMGT7) as the MGT-7 data layer reads them (FormMGT7 by FYear).
+CREATE VIEW [FormMGT7] AS SELECT * FROM [frmMGT7];
 -- The MBP-1 master data reads the company and its directors under these names; cnt is a director's id.
 CREATE VIEW [tbl_CompDtls] AS SELECT * FROM [CompanyMast];
 CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];

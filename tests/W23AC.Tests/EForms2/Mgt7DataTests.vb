@@ -66,7 +66,7 @@ Namespace EForms2
             Assert.DoesNotContain(m_Closed, Function(m) m.Contains("Please select director name."))
         End Sub
         <Fact>
-        Public Sub ShareCapitalSavesItsFiguresForTheYear()
+        Public Sub ShareCapitalSavesItsFiguresForTheYearAndShowsThemAgain()
             Dim f As New Frm_Share_Capital
             f.Sendopetion()
             Open(f)
@@ -76,6 +76,15 @@ Namespace EForms2
             Dim saved = Rows("SELECT Fyear, DataInput FROM frmMGT7 WHERE TagId = 'NoOfAuthorisedShares'")
             Assert.Equal("1000", CStr(saved.Rows(0)("DataInput")))
             Assert.Equal(2023L, CLng(saved.Rows(0)("Fyear")))
+            ' Saved again, the figures update their rows; reopened, they are shown.
+            Member(Of Button)(f, "BtnSave").PerformClick()
+            Pump()
+            Assert.Equal(1, Rows("SELECT * FROM frmMGT7 WHERE TagId = 'NoOfAuthorisedShares'").Rows.Count)
+            f.Close()
+            Dim g As New Frm_Share_Capital
+            g.Sendopetion()
+            Open(g)
+            Assert.Equal("1000", Member(Of TextBox)(g, "txtNoofAuthorised_D1").Text)
         End Sub
     End Class
 End Namespace
