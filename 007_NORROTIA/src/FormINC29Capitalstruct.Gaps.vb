@@ -84,7 +84,14 @@ Partial Class FormINC29Capitalstruct
             Return CLSCompny.c_CompId
         End Get
     End Property
+    ' After the fetch, the boxes show the cells saved for the company and the year.
     Private Sub rnq()
+        GetData()
+        BindData()
+    End Sub
+    ' The worker the form starts when it loads runs the read steps (rnn) on the form's thread.
+    Private Sub rnf_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles rnf.DoWork
+        Invoke(New MyDelegate(AddressOf rnn))
     End Sub
     Private Sub rnu()
     End Sub

@@ -66,7 +66,7 @@ Namespace EForms2
             Assert.Single(m_Closed)
         End Sub
         <Fact>
-        Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYear()
+        Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYearAndShowsThemAgain()
             Dim f As New FormINC29Capitalstruct
             f.SendOption()
             Open(f)
@@ -85,6 +85,11 @@ Namespace EForms2
             Member(Of Button)(f, "ButtonSimpan").PerformClick()
             Pump()
             Assert.Equal(21, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
+            f.Close()
+            Dim g As New FormINC29Capitalstruct
+            g.SendOption()
+            Open(g)
+            Assert.Equal("1000", Member(Of TextBox)(g, "TextCapitalSdm").Text)
         End Sub
         <Fact>
         Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
