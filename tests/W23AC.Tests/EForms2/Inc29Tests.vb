@@ -66,13 +66,30 @@ Namespace EForms2
             Assert.Single(m_Closed)
         End Sub
         <Fact>
-        Public Sub CapitalStructureCheckAsksForTheCapital()
+        Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYearAndShowsThemAgain()
             Dim f As New FormINC29Capitalstruct
             f.SendOption()
             Open(f)
             Member(Of Button)(f, "ButtonSimpan").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please enter the capital."))
+            Member(Of TextBox)(f, "txtBanyaknyaSahamBermodal").Text = "100"
+            Member(Of TextBox)(f, "TextJumlahNominalPerLembarSaham").Text = "10"
+            Member(Of Button)(f, "ButtonSimpan").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Record saved successfully."))
+            Dim saved = Rows("SELECT TagValue, Tagvalue1, DataInput FROM Tbl_27INC WHERE Fyear = 2023")
+            Assert.Equal(21, saved.Rows.Count)
+            Assert.Equal("1000", CStr(saved.Select("TagValue = '15'")(0)("DataInput")))
+            ' A second save updates the same rows.
+            Member(Of Button)(f, "ButtonSimpan").PerformClick()
+            Pump()
+            Assert.Equal(21, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
+            f.Close()
+            Dim g As New FormINC29Capitalstruct
+            g.SendOption()
+            Open(g)
+            Assert.Equal("1000", Member(Of TextBox)(g, "TextCapitalSdm").Text)
         End Sub
         <Fact>
         Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
@@ -83,6 +100,9 @@ Namespace EForms2
             Member(Of Button)(f, "btnAddSubscriber").PerformClick()
             Pump()
             Assert.Equal("Beta Ltd", CStr(Rows("SELECT bodycorporate FROM Tbl_Subscriber").Rows(0)(0)))
+            Dim listed = Member(Of ListView)(f, "ListView_Sub").Items
+            Assert.Equal("Beta Ltd", listed(0).Text)
+            Assert.Equal("1", listed(0).SubItems(3).Text)
             Member(Of Button)(f, "btnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
