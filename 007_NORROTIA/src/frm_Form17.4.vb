@@ -226,7 +226,7 @@ Partial Public Class frm_Form17
             objForm17_BLL.Data_Form17_2.DataInput3 = UtilHelper.DateToNumber(dtpfiling.Value)
         End If
         objForm17_BLL.Data_Form17_2.FrmType = Formnumber
-        objForm17_BLL.Data_Form17_2.FlagN1 = FormType
+        objForm17_BLL.Data_Form17_2.FlagN1 = Val(FormType)
         objForm17_BLL.AddForm17_2_List()
     End Sub
 #End Region
@@ -384,6 +384,9 @@ Partial Public Class frm_Form17
     End Sub
     Private Sub Dtpdateofapointmnt_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dtpdateofapointmnt.ValueChanged
 
+    End Sub
+    Private Sub btn_save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_save.Click
+        BackgroundWorker1.RunWorkerAsync()
     End Sub
     ''' <summary>
     ''' Runs on the worker thread; Invoke blocks until SaveForm17 finishes on the UI thread, while

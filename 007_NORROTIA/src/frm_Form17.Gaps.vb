@@ -2,7 +2,12 @@
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_Form17
     Private ApplicantNameGlobal As Object
-    Private ApplicationIDGLOBAL As Object
+    ' The company the form is saved for (Form17_BLL.Insert takes it as CompId).
+    Private ReadOnly Property ApplicationIDGLOBAL As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Sub ApplyTheme(ByVal p1 As Object)
     End Sub
     ''' <summary>Null or DBNull as empty text.</summary>
@@ -72,9 +77,9 @@ Partial Class frm_Form17
     End Function
     Private Sub btn_GeneratePDF_Click(ByVal p1 As Object, ByVal p2 As Object)
     End Sub
-    Private cmbauditorexpln As Object
-    Private cmborgcategory As Object
-    Private dtpaudfilatlrn As Object
+    Friend WithEvents cmbauditorexpln As New WebControl.WebCombo
+    Friend WithEvents cmborgcategory As New WebControl.WebCombo
+    Friend WithEvents dtpaudfilatlrn As New DateTimePicker
     Private Sub fillEnterpreneurType()
     End Sub
     Friend WithEvents lblAppointPositionCapacity As New Label
@@ -125,8 +130,8 @@ Partial Class frm_Form17
     Friend WithEvents lblorgcategory As New Label
     Friend WithEvents lblspacein As New Label
     Friend WithEvents lblssgdadhsn As New Label
-    Private rbtiepfarticle As Object
-    Private rchoicenfra As Object
+    Friend WithEvents rbtiepfarticle As New RadioButton
+    Friend WithEvents rchoicenfra As New RadioButton
     Private Sub save_details_doc()
     End Sub
     Private Function setCode(ByVal p1 As Object) As Object
