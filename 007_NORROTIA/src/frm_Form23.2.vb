@@ -2039,7 +2039,8 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.ne7cf46a078fed4fafd0b5e3a)
         Me.n2b4c342f5433ebe591a1da77 = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.n2b4c342f5433ebe591a1da77)
-        Me.nca358758f6d27e6cf4527293 = New WebControl.WebCombo()
+        ' The signatory's designation is the list the loader fills (FillDetailsAboutRelatedPartyList).
+        Me.nca358758f6d27e6cf4527293 = Me.cmbDesignationM
         Me.Controls.Add(Me.nca358758f6d27e6cf4527293)
         Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebCombo()
         Me.Controls.Add(Me.n57a811f1ed181bb2fd2786c1)

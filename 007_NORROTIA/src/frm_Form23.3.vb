@@ -162,13 +162,13 @@ Partial Public Class frm_Form23
         cmbDesignationM.Items.Clear()
         cmbDesignationM.ItemData.Clear()
         If (Not dstDesignation Is Nothing) Then
-            If (Not dstDesignation.Tables("tbl_designation_master1") Is Nothing) Then
+            If (Not dstDesignation.Tables(W23ACDALC.DatabaseSetup.TranMasTable) Is Nothing) Then
                 Dim DRow As DataRow
-                For Each DRow In dstDesignation.Tables("tbl_designation_master1").Rows
-                    ' short_description and designation_id are added without null replacement,
+                For Each DRow In dstDesignation.Tables(W23ACDALC.DatabaseSetup.TranMasTable).Rows
+                    ' The designation and its id are added without null replacement,
                     ' again as index-aligned pairs.
-                    cmbDesignationM.Items.Add(DRow.Item("short_description"))
-                    cmbDesignationM.ItemData.Add(DRow.Item("designation_id"))
+                    cmbDesignationM.Items.Add(DRow.Item("Designation"))
+                    cmbDesignationM.ItemData.Add(DRow.Item("Id"))
                 Next
             End If
         End If

@@ -101,7 +101,7 @@ Namespace EForms1
             cmd.CommandText = sql
             Dim ds As DataSet = con.GetDataSet(cmd)
             con.Close()
-            Return ds.Tables(0)
+            Return If(ds.Tables.Count > 0, ds.Tables(0), Nothing)
         End Function
     End Class
 End Namespace
