@@ -5,15 +5,38 @@ Namespace WebControlCS
     ''' <summary>
     ''' The form-field work of the RTF templates (ClsRtf and the register reports): the details of
     ''' a control node, the text of a node, writing a value into a node and handing the filled tree
-    ''' on to be saved. How a template marks its controls is not known here, so getControldetails
-    ''' finds no field (item 0 is "") and the callers leave the template as it is.
+    ''' on to be saved. A template marks a control as one group:
+    ''' {\control{\*\ctlname lbl_Caption-Bookmark}{\*\ctlshd\shd1}{\ctlvalue shown text}}
+    ''' (the shading group is optional; readers of the RTF show only the value's text).
     ''' </summary>
     Public NotInheritable Class RtfUtils
 
         ''' <summary>Items: 0 tag, 1 field, 2 name node, 3 shading node, 4 value node. No field found: tag "".</summary>
         Public Shared Function getControldetails(ByVal node As RtfTreeNode) As ArrayList
-            Return New ArrayList From {"", Nothing, Nothing, Nothing, Nothing}
+            Dim field As RtfTreeNode = node.ParentNode
+            Dim name As RtfTreeNode = Nothing, value As RtfTreeNode = Nothing
+            Dim shading As New ControlShading
+            If field IsNot Nothing Then
+                For Each g As RtfTreeNode In field.ChildNodes
+                    Dim k = g.ChildNodes.FirstOrDefault(Function(c) c.NodeType = RtfNodeType.Keyword)
+                    If g.NodeType <> RtfNodeType.Group OrElse k Is Nothing Then Continue For
+                    Select Case k.NodeKey
+                        Case "ctlname" : name = g
+                        Case "ctlvalue" : value = g
+                        Case "ctlshd"
+                            Dim shd = g.ChildNodes.FirstOrDefault(Function(c) c.NodeKey = "shd")
+                            If shd IsNot Nothing Then shading.PropertiesStr = "shd=" & shd.Parameter
+                    End Select
+                Next
+            End If
+            If name Is Nothing OrElse value Is Nothing Then Return New ArrayList From {"", Nothing, Nothing, Nothing, Nothing}
+            Return New ArrayList From {node.NodeKey, field, name, shading, value}
         End Function
+
+        ''' <summary>The shading a control is marked with ("shd=1", ...; "" when unmarked).</summary>
+        Public Class ControlShading
+            Public Property PropertiesStr As String = ""
+        End Class
 
         ''' <summary>The text below the node (or the value itself when it is no node).</summary>
         Public Shared Function GotValue(ByVal item As Object) As String

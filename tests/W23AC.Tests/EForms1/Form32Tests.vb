@@ -20,6 +20,12 @@ Namespace EForms1
 
         <Fact>
         Public Sub DIR12ChecklistOpensTheTickedDocumentFromItsTemplate()
+            ' The templates ship beside the exe, which under the test runner is the runner's folder.
+            Dim shipped = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WordForm")
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "WordForm"))
+            For Each f In IO.Directory.GetFiles(shipped)
+                IO.File.Copy(f, IO.Path.Combine(Application.StartupPath, "WordForm", IO.Path.GetFileName(f)), True)
+            Next
             Dim chk As New Frm_chklistdir
             m_UnderTest.Add(chk)
             chk.Show()
@@ -27,8 +33,12 @@ Namespace EForms1
             Field(Of CheckBox)(chk, "chk_1").Checked = True
             Field(Of Button)(chk, "btn_print").PerformClick()
             Pump()
-            Assert.DoesNotContain(Messages, Function(m) m.Contains("Template Folder"))
-            Assert.NotNull(Opened(Of frm_Affdavit)())
+            Dim doc = Opened(Of frm_Affdavit)()
+            Assert.NotNull(doc)
+            ' The template's field becomes a row to fill: its caption and a box for its bookmark.
+            Dim page = Field(Of TabPage)(doc, "TabPage2")
+            Assert.Contains("lbl_Director name", page.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+            Assert.Contains("DirectorName;", page.Controls.OfType(Of TextBox)().Select(Function(t) CStr(t.Tag)))
         End Sub
     End Class
 End Namespace
