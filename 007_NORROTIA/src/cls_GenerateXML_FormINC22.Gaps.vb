@@ -13,33 +13,33 @@ Partial Class cls_GenerateXML_FormINC22
         If TypeOf value Is Date Then Return value
         Return Val(CStr(value).Replace(",", ""))
     End Function
-    Friend cnst_DataType_Integer As Object
+    Friend cnst_DataType_Integer As Object = "Integer"
     Friend Function fCommon_ConvertToString(ParamArray args() As Object) As String
         ' Text of a value: Nothing and DBNull give "".
         If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
         Return CStr(args(0))
     End Function
     Friend cnst_Tab_FORM22_INC As Object
-    Friend cnst_DataType_String As Object
+    Friend cnst_DataType_String As Object = "String"
     Friend cnst_Tab_Form18 As Object
     Friend cnst_str_Value_38009 As Object
     Friend cnst_Tab_Jurisdiction_Master As Object
     Friend cnst_Tab_Person As Object
     Friend cnst_Filter_ID As Object
-    Friend cnst_str_ElementName As Object
-    Friend cnst_lineend As Object
+    Friend cnst_str_ElementName As Object = "ElementName"
+    Friend cnst_lineend As Object = ">"
     Friend cnst_Tab_Address As Object
     Friend cnst_str_Designation As Object
     Friend cnst_str_ElementFlag As Object
     Friend cnst_cnst_str_VALUEINTorSTRING As Object
     Friend cnst_str_ReportFieldCode As Object
     Friend cnst_str_Comma As Object
-    Friend cnst_SPACE As Object
+    Friend cnst_SPACE As Object = " "
     Friend cnst_Filter_Jurisdiction As Object
-    Friend cnst_linestart As Object
+    Friend cnst_linestart As Object = "<"
     Friend cnst_str_FLAG_FOR_ATTRIBUTE As Object
     Friend cnst_str_FOR_ATTRIBUTE As Object
-    Friend cnst_EndLineStart As Object
+    Friend cnst_EndLineStart As Object = "</"
     Friend cnst_Tab_AddressMaster As Object
     Friend cnst_str_AddressID As Object
     Friend cnst_Filter_AddressID As Object
@@ -65,10 +65,11 @@ Partial Class cls_GenerateXML_FormINC22
     Friend Function fCommon_GetCountryName(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend cnst_Tab_FormXML22_New As Object
+    ' The element templates of the two layouts, as XmlStructureMas_DALC.GetData_XmlStructure_FormINC22 names them.
+    Friend cnst_Tab_FormXML22_New As Object = "XMLStructureMas_INC22"
     Friend cnst_str_MasterTableCode As Object
     Friend cnst_str_ValueType As Object
-    Friend cnst_Tab_FormXML22_Existing As Object
+    Friend cnst_Tab_FormXML22_Existing As Object = "XMLStructureMasIFSC_INC22"
     Friend NotInheritable Class cnst_str_TDS_NAME
         Public Shared Trim As Object
     End Class
@@ -169,5 +170,10 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_str_Category_4 As Object
     Friend cnst_str_Option_1 As Object
     Friend cnst_str_Option_2 As Object
-    Friend gco_UserContext As Object
+    ' The company whose Form 18 is read (Form18_BLL.GetData_FormINC22_Gen takes it as CompId).
+    Friend ReadOnly Property gco_UserContext As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
 End Class

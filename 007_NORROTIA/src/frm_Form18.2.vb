@@ -49,6 +49,8 @@ Partial Public Class frm_Form18
         _Form18_ID = Form18_ID
         ' The generate step works on the year chosen.
         i_Selectedyear = FinYear
+        ' The saved Form 18 the generate step reads (its header id; a new form has none yet).
+        i_Selectedmonth = Form18_ID
         Call loadDropDowns66()
         Call loadDesignation()
         Call GetMonth(WebCmbMonth)

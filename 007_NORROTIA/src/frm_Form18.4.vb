@@ -93,6 +93,7 @@ Partial Public Class frm_Form18
 
       If im > 0 Then
          FundID = im
+         i_Selectedmonth = FundID
          ' hqf must run before hqg, so that the reload overwrites freshly blanked controls with
          ' the stored values.
          Me.hqf()

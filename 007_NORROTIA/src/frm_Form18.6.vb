@@ -112,6 +112,7 @@ Partial Public Class frm_Form18
             ' The timestamp goes into the temporary path, to the second. The generator writes the
             ' filing XML to this path, and Createpdf later reads it as its XML source.
             DestinationFolder = System.Windows.Forms.Application.StartupPath & "\Tempfolder" & System.DateTime.Now.ToString("dd-MM-yyyy-h-mm-ss") & "\Form18INC221PDF.pdf"
+            Directory.CreateDirectory(Path.GetDirectoryName(DestinationFolder))
             ' The DoEvents calls around Show let the wait form paint before the synchronous
             ' validation and generation block the UI thread.
             System.Windows.Forms.Application.DoEvents()
