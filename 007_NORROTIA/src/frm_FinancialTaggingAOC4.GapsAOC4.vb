@@ -442,13 +442,9 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Sub FillGrid() : End Sub
     Private Sub FillNextSheetElements() : End Sub
     Private Sub FillPreviousSheetElements() : End Sub
-    Private Sub FillTreeGrid() : End Sub
     Private Sub LoadDimentionList() : End Sub
-    Private Sub LoadExcelData() : End Sub
-    Private Sub LoadFinancialDetails() : End Sub
     Private Sub LoadGroupsForPePP() : End Sub
     Private Sub LoadTag() : End Sub
-    Private Sub LoadTagDetails() : End Sub
     Private Sub Load_ParticularTree() : End Sub
     Private Sub LoadfileInWebBrowserControl() : End Sub
     Private Sub RearrangePEPPComboView() : End Sub
@@ -606,7 +602,20 @@ Partial Public Class frm_FinancialTaggingAOC4
         MessageBox.Show(objException.DatabaseError, FORM_NAME, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Return False
     End Function
+    ' The tag of one figure of the tree: its name, amount and form type and the element given, for
+    ' the year chosen (FlagN1 1 keeps it); a figure already tagged keeps its row, so a second save updates it.
     Private Sub FillTagEntity(ByVal node As AdvancedDataGridView.TreeGridNode, ByVal cell As Object)
+        Dim tags() As DataRow = dsFinancialData.Tables(LibFinancialDetails).Select("AccountName = " & q(NullToString(node.Cells(0).Value)) & " AND FrmType = " & q(NullToString(node.Cells(3).Value)))
+        With objFinancialTagBLL.Data_finTag
+            .ID = If(tags.Length > 0, CInt(tags(0)("ID")), 0)
+            .AccountName = NullToString(node.Cells(0).Value)
+            .Amount = ParseAmount(node.Cells(1).Value)
+            .FrmType = NullToString(node.Cells(3).Value)
+            .ElementName = NullToString(cell).Trim
+            .FYear = CurrentYear
+            .FlagN1 = 1
+        End With
+        objFinancialTagBLL.AddfinTag()
     End Sub
     Private Sub FillDeleteTagEntity(ByVal cell As Object)
     End Sub
@@ -640,4 +649,47 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Sub LoadDetailTagSummary() : End Sub
     Private Sub LoadMultipleTextboxTags() : End Sub
     Private Sub LoadSingleTextboxTags() : End Sub
+
+    ' --- loading (Load starts BackgroundWorker1) and the tag box ----------------------------------
+    ' The loaders fill the screen's controls, so the worker hands LoadAllData to the screen's thread.
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Me.Invoke(New MethodInvoker(AddressOf LoadAllData))
+    End Sub
+    ' The company's tags for the year chosen (FinancialTag).
+    Private Sub LoadTagDetails()
+        dsFinancialData = New W23ACBLL.FinancialTag_BLL().GetData_Compare(CurrentYear, CompanyID)
+    End Sub
+    ' The company's financial figures for the year chosen, of every form type (Financial_Parameters).
+    Private Sub LoadFinancialDetails()
+        mds_ds = New W23ACBLL.FinancialParameter_BLL().GetData("AOC-4", CurrentYear, CompanyID)
+    End Sub
+    ' One branch per form type, under it one row per figure: name, amount, the tag saved for it
+    ' and (hidden) the form type.
+    Private Sub FillTreeGrid()
+        dgr_ThoMo.Nodes.Clear()
+        Dim groups As New Dictionary(Of String, AdvancedDataGridView.TreeGridNode)
+        For Each row As DataRow In mds_ds.Tables("SpecifyBreif").Rows
+            Dim frmType As String = NullToString(row("FlagC2"))
+            If Not groups.ContainsKey(frmType) Then groups(frmType) = dgr_ThoMo.Nodes.Add(frmType)
+            Dim tags() As DataRow = dsFinancialData.Tables(LibFinancialDetails).Select("AccountName = " & q(NullToString(row("TagName"))) & " AND FrmType = " & q(frmType))
+            groups(frmType).Nodes.Add(row("TagName"), row("Amount"), If(tags.Length > 0, tags(0)("ElementName"), ""), frmType)
+        Next
+        For Each group As AdvancedDataGridView.TreeGridNode In groups.Values
+            group.Expand()
+        Next
+    End Sub
+    ' The sheet shows the document stored for this screen and the year chosen (CmTxDo), if any.
+    Private Sub LoadExcelData()
+        Dim docs As DataTable = New W23ACBLL.WordDocMaster_BLL().GetData(Me.Name, CurrentYear, CompanyID).Tables("CmTxDo")
+        If docs IsNot Nothing AndAlso docs.Rows.Count > 0 AndAlso Not IsDBNull(docs.Rows(0)("Document")) Then
+            Spreadsheet_ThuyetMinh.XMLData = System.Text.Encoding.UTF8.GetString(DirectCast(docs.Rows(0)("Document"), Byte()))
+        End If
+    End Sub
+    ' Ok beside the tag box saves the tag typed for the figure chosen in the tree and reads the tree again.
+    Private Sub btn_Ok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Ok.Click
+        If dgr_ThoMo.CurrentNode Is Nothing OrElse dgr_ThoMo.CurrentNode.Parent Is Nothing Then Exit Sub
+        objFinancialTagBLL = New W23ACBLL.FinancialTag_BLL
+        FillTagEntity(dgr_ThoMo.CurrentNode, WebTextBox1.Text)
+        If SaveTagging() Then LoadAllData()
+    End Sub
 End Class

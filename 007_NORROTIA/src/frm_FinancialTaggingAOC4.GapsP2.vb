@@ -70,11 +70,11 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Const YearLimit As Integer = 0
     Private Const IsViewContent As Boolean = False
     Private Const PCV765StartYear As Integer = 0
-    Private Const LibFinancialDetails As String = ""
-    Private Const FD_Year As String = ""
-    Private Const FD_Year2 As String = ""
+    Private Const LibFinancialDetails As String = "FinancialTag"
+    Private Const FD_Year As String = "FYear = "
+    Private Const FD_Year2 As String = "FYear = "
     Private Const ZeroLength As Integer = 0
-    Private Const FD_Year3 As String = ""
+    Private Const FD_Year3 As String = "FYear = "
     Private Const FinancialTag_ContentNo As String = "FinancialTag_ContentNo"
     Private Const FinancialTag_ContentRef As String = "FinancialTag_ContentRef"
     Private Const FinancialTag_ContentNameEng As String = "FinancialTag_ContentNameEng"
