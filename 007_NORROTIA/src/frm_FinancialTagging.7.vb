@@ -333,7 +333,7 @@ Partial Public Class frm_FinancialTagging
     ''' If none is usable it prompts for a file, stores it and reads it back, so the sheet always
     ''' loads from a local copy of the database record.
     ''' </summary>
-    Private Sub checkDocName() Handles btnLoadDocument.Click
+    Private Sub checkDocName() Handles btnLoadDocument.Click, Button3.Click
 
         strDocFullPath = ""
         data_WordDocMaster = New WordDocMaster_BLL

@@ -3,8 +3,8 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_FinancialTagging
     Friend NotInheritable Class e_admin
-        Public Shared cellcolumnname As Object
-        Public Shared SHEETINDEX As Object
+        Public Shared cellcolumnname As Object = "C"
+        Public Shared SHEETINDEX As Object = "S"
         Public Shared openingbract As Object
         Public Shared replacenegationsign As Object
         Public Shared ConversionUnit As Object
@@ -16,7 +16,7 @@ Partial Class frm_FinancialTagging
         Public Shared startindex As Object
         Public Shared tenDefault2 As Object
         Public Shared t1 As Object = 1
-        Public Shared CELLID As Object
+        Public Shared CELLID As Object = "R"
         Public Shared colorcheck As Object
         Public Shared defaultaccountheadpresentlimit As Object
         Public Shared accountheadMissing As Object
@@ -369,7 +369,12 @@ Partial Class frm_FinancialTagging
     Friend TTagData As Object
     Friend DECIMAL_ONE As Integer = 1
     Friend DECIMAL_NONE As Integer = 0
-    Friend Rw As Object
+    ' The row (year) the tagging works on: the year chosen.
+    Friend ReadOnly Property Rw As Object
+        Get
+            Return FinYear
+        End Get
+    End Property
     Friend Function fUnSignAmount_CSV(ParamArray args() As Object) As Double
         ' Number in a value without its sign: Nothing, DBNull and blank give 0.
         If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return 0
@@ -414,7 +419,12 @@ Partial Class frm_FinancialTagging
     Friend Function SrchNode(ByVal key As Object) As AdvancedDataGridView.TreeGridNode
         Return FindTreeNodeByCellText(Me, key)
     End Function
-    Friend PropUsid As Object
+    ' The company worked on.
+    Friend ReadOnly Property PropUsid As Object
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Friend gsXbrlTempXlsFile As Object
     Friend EN_US As Object
     Friend Function VlookupValue(ParamArray args() As Object) As Object
@@ -768,8 +778,15 @@ Partial Class frm_FinancialTagging
     Friend crtBeforeSec As Object
     Friend crtBeforeWhl As Object
     Friend crtBeforeUnit As Object
-    Friend gSessionInfo As Object
+    ' The company the tags are saved for.
+    Friend ReadOnly Property gSessionInfo As Object
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    ' After a save the screen reads its data again.
     Friend Sub readData(ParamArray args() As Object)
+        LoadSpreadSheet()
     End Sub
     Friend Function GetAccountID(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -781,6 +798,8 @@ Partial Class frm_FinancialTagging
     ' Shows the local copy of the stored document (XML Spreadsheet) in the sheet.
     Friend Sub LoadDocumentIntoSheet(ParamArray args() As Object)
         axframeworknc.XMLData = IO.File.ReadAllText(strDocFullPath)
+        ' The screen's visible sheet, whose cell the tag helpers read, shows it too.
+        AxSpreadsheet1.XMLData = axframeworknc.XMLData
     End Sub
     Friend CellsMasterId As Object
     Friend Sub Redo_Undo(ParamArray args() As Object)
@@ -1053,11 +1072,67 @@ Partial Class frm_FinancialTagging
     End Function
     Friend Sub getSidforDisclosure(ParamArray args() As Object)
     End Sub
+    ' The element tree: one branch per form type, under it the company's figures of the year chosen
+    ' (Financial_Parameters): name, form type, amount.
     Friend Sub BindElementGrid(ParamArray args() As Object)
+        TreeGridView1.Nodes.Clear()
+        Dim groups As New Dictionary(Of String, AdvancedDataGridView.TreeGridNode)
+        For Each row As DataRow In New W23ACBLL.FinancialParameter_BLL().GetData("AOC-4", FyearMaster, PropUsid).Tables("SpecifyBreif").Rows
+            Dim frmType As String = NullToString(row("FlagC2"))
+            If Not groups.ContainsKey(frmType) Then groups(frmType) = TreeGridView1.Nodes.Add(frmType)
+            groups(frmType).Nodes.Add(row("TagName"), frmType, row("Amount"), "")
+        Next
+        For Each group As AdvancedDataGridView.TreeGridNode In groups.Values
+            group.Expand()
+        Next
     End Sub
+    ' The tags saved for the year (FinancialTag): a tagged figure shows the amount of its sheet cell and keeps the cell.
     Friend Sub FillTagValues(ParamArray args() As Object)
+        dsTagsOfYear = New W23ACBLL.FinancialTag_BLL().GetData_Compare(FyearMaster, PropUsid)
+        For Each group As AdvancedDataGridView.TreeGridNode In TreeGridView1.Nodes
+            For Each node As AdvancedDataGridView.TreeGridNode In group.Nodes
+                Dim tags() As DataRow = dsTagsOfYear.Tables(FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
+                If tags.Length > 0 Then
+                    node.Cells(2).Value = tags(0)("Amount")
+                    node.Cells(3).Value = tags(0)("ParentElementName")
+                End If
+            Next
+        Next
     End Sub
+    ' Tagged figures are drawn green and their cells are marked in the sheet.
     Friend Sub RefreshTagView(ParamArray args() As Object)
+        For Each group As AdvancedDataGridView.TreeGridNode In TreeGridView1.Nodes
+            For Each node As AdvancedDataGridView.TreeGridNode In group.Nodes
+                If NullToString(node.Cells(3).Value) <> "" Then
+                    node.DefaultCellStyle.ForeColor = Color.Green
+                    TaggedasUsers(NullToString(node.Cells(3).Value))
+                End If
+            Next
+        Next
+    End Sub
+    Private dsTagsOfYear As DataSet
+    ' Load's worker: the loaders fill the screen's controls, so LoadSpreadSheet runs on the screen's thread.
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Me.Invoke(New MethodInvoker(AddressOf LoadSpreadSheet))
+    End Sub
+    ' A double click on a figure tags the sheet's chosen cell to it (its amount and place, for the year
+    ' chosen); a figure already tagged keeps its row, so tagging it again updates it.
+    Private Sub TreeGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles TreeGridView1.CellDoubleClick
+        Dim node As AdvancedDataGridView.TreeGridNode = TreeGridView1.CurrentNode
+        If node Is Nothing OrElse node.Parent Is Nothing Then Exit Sub
+        Dim tags() As DataRow = dsTagsOfYear.Tables(FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
+        objFinTagBLL = New W23ACBLL.FinancialTag_BLL
+        With objFinTagBLL.Data_finTag
+            .ID = If(tags.Length > 0, CInt(tags(0)("ID")), 0)
+            .ElementName = NullToString(node.Cells(0).Value)
+            .FrmType = NullToString(node.Cells(1).Value)
+            .Amount = get_DoubleValue(AxSpreadsheet1.ActiveCell.Value)
+            .ParentElementName = getCurrentCellId(AxSpreadsheet1.ActiveCell)
+            .FYear = FyearMaster
+            .FlagN1 = 1
+        End With
+        objFinTagBLL.AddfinTag()
+        SaveFinancialTag()
     End Sub
     Friend counterpartTag As Object
     Friend UserInfo As Object

@@ -127,5 +127,43 @@ Namespace Financial
             Dim shown = Figure(Find(Of AdvancedDataGridView.TreeGridView)(again, "dgr_ThoMo"), "Share capital")
             Assert.Equal("EquityShareCapital", CStr(shown.Cells(2).Value))
         End Sub
+        <Fact>
+        Public Sub OldTaggingShowsTheFiguresTagsASheetCellAndShowsItAgain()
+            ' The statement the user loads into the sheet (stored for the screen and year).
+            Dim book = "<?xml version=""1.0""?><Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""BS""><Table><Row><Cell><Data ss:Type=""String"">Share capital</Data></Cell><Cell><Data ss:Type=""Number"">5100</Data></Cell></Row></Table></Worksheet></Workbook>"
+            Dim doc As New W23ACBLL.WordDocMaster_BLL
+            doc.Data_WordDocMaster.DocName = "bs"
+            doc.Data_WordDocMaster.Document = Text.Encoding.UTF8.GetBytes(book)
+            doc.Data_WordDocMaster.FYear = Year
+            doc.Data_WordDocMaster.FlagC1 = "frm_FinancialTagging"
+            doc.AddWordDocMaster()
+            Assert.True(doc.Insert(1, BrasatiaException.BrasatiaException.getNewObject()))
+            ' As U2:174 opens it.
+            Dim frm As New frm_FinancialTagging
+            frm.SendOption()
+            Open(frm)
+            Dim tree = Find(Of AdvancedDataGridView.TreeGridView)(frm, "TreeGridView1")
+            Dim node = Figure(tree, "Share capital")
+            Assert.Equal(5000.0, CDbl(node.Cells(2).Value))
+            Press(Find(Of Button)(frm, "Button3"))
+            Dim sheet As Object = Find(Of Control)(frm, "AxSpreadsheet1")
+            ' The user clicks the amount cell (B1) of the statement.
+            Dim cells = DirectCast(sheet.Controls(0), DataGridView)
+            cells.CurrentCell = cells.Rows(0).Cells(1)
+            For i = 1 To 2
+                tree.CurrentCell = Figure(tree, "Share capital").Cells(0)
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tree, {New DataGridViewCellEventArgs(0, tree.CurrentCell.RowIndex)})
+            Next
+            Dim saved = Rows("SELECT * FROM FinancialTag WHERE FYear = 2023")
+            Assert.Equal(1, saved.Count)
+            Assert.Equal(5100.0, CDbl(saved(0)("Amount")))
+
+            Dim again As New frm_FinancialTagging
+            again.SendOption()
+            Open(again)
+            Dim shown = Figure(Find(Of AdvancedDataGridView.TreeGridView)(again, "TreeGridView1"), "Share capital")
+            Assert.Equal(5100.0, CDbl(shown.Cells(2).Value))
+            Assert.Equal(CStr(saved(0)("ParentElementName")), CStr(shown.Cells(3).Value))
+        End Sub
     End Class
 End Namespace
