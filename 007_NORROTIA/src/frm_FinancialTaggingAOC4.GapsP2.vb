@@ -70,6 +70,7 @@ Partial Public Class frm_FinancialTaggingAOC4
     Private Const YearLimit As Integer = 0
     Private Const IsViewContent As Boolean = False
     Private Const PCV765StartYear As Integer = 0
+    ' The table the data layer returns for the tags (FinancialTag) and the filter on its year column.
     Private Const LibFinancialDetails As String = "FinancialTag"
     Private Const FD_Year As String = "FYear = "
     Private Const FD_Year2 As String = "FYear = "
