@@ -250,17 +250,17 @@ Partial Public Class frm_FinancialTagging
         ' The current and "previous" lookups below use the same two filters on the same table. So
         ' chng_clk_tag and PBox are both True exactly when dtst_fintag has no row for curr_rw_indx
         ' and none for PrvLvl.
-        Dim ft_current_row() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-        Dim ft_current_row1() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
-        Dim ft_Previous_row() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-        Dim ft_Previous_row1() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+        Dim ft_current_row() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+        Dim ft_current_row1() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+        Dim ft_Previous_row() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+        Dim ft_Previous_row1() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
         If ft_current_row.Length = 0 And ft_current_row1.Length = 0 And ft_Previous_row.Length = 0 And ft_Previous_row1.Length = 0 Then
             chng_clk_tag = True
         Else
             chng_clk_tag = False
         End If
-        ft_current_row = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-        ft_current_row1 = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+        ft_current_row = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+        ft_current_row1 = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
         If ft_current_row.Length = 0 And ft_current_row1.Length = 0 Then
             PBox = True
         Else
@@ -348,12 +348,12 @@ Partial Public Class frm_FinancialTagging
             ' LoadSpreadSheet does.
             dtst_prevfintag = fnote.GetData(PrvLvl, PropUsid)
             fnote = Nothing
-            Dim ft_current_row() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-            Dim ft_current_row1() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            Dim ft_current_row() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+            Dim ft_current_row1() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
             Dim autofill_row As DataRow()
             Dim autofill_row1 As DataRow()
-            Dim ft_Previous_row() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-            Dim ft_Previous_row1() As DataRow = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            Dim ft_Previous_row() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+            Dim ft_Previous_row1() As DataRow = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
             ' Gives the same chng_clk_tag and PBox results as LoadFinancialTag, because it applies
             ' the same filters to the same dataset.
             If ft_current_row.Length = 0 And ft_current_row1.Length = 0 And ft_Previous_row.Length = 0 And ft_Previous_row1.Length = 0 Then
@@ -361,8 +361,8 @@ Partial Public Class frm_FinancialTagging
             Else
                 chng_clk_tag = False
             End If
-            ft_current_row = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
-            ft_current_row1 = dtst_fintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            ft_current_row = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & curr_rw_indx)
+            ft_current_row1 = dtst_fintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
             If ft_current_row.Length = 0 And ft_current_row1.Length = 0 Then
                 PBox = True
             Else
@@ -370,8 +370,8 @@ Partial Public Class frm_FinancialTagging
             End If
             ' Both autofill lookups filter the previous-row dataset on PrvLvl. chng_clk_field is
             ' True only when that dataset has no row for the previous row.
-            autofill_row = dtst_prevfintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
-            autofill_row1 = dtst_prevfintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            autofill_row = dtst_prevfintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            autofill_row1 = dtst_prevfintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
             If autofill_row.Length = 0 And autofill_row1.Length = 0 Then
                 chng_clk_field = True
             Else
@@ -379,7 +379,7 @@ Partial Public Class frm_FinancialTagging
             End If
             ' This check is the same as the one above, so chng_clk_autofill always equals
             ' chng_clk_field after this method.
-            ft_current_row1 = dtst_prevfintag.Tables(FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
+            ft_current_row1 = dtst_prevfintag.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("FYear=" & PrvLvl)
             If ft_current_row1.Length = 0 Then
                 chng_clk_autofill = True
             Else

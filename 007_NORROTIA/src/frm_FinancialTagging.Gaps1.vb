@@ -1091,7 +1091,7 @@ Partial Class frm_FinancialTagging
         dsTagsOfYear = New W23ACBLL.FinancialTag_BLL().GetData_Compare(FyearMaster, PropUsid)
         For Each group As AdvancedDataGridView.TreeGridNode In TreeGridView1.Nodes
             For Each node As AdvancedDataGridView.TreeGridNode In group.Nodes
-                Dim tags() As DataRow = dsTagsOfYear.Tables(FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
+                Dim tags() As DataRow = dsTagsOfYear.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
                 If tags.Length > 0 Then
                     node.Cells(2).Value = tags(0)("Amount")
                     node.Cells(3).Value = tags(0)("ParentElementName")
@@ -1120,7 +1120,7 @@ Partial Class frm_FinancialTagging
     Private Sub TreeGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles TreeGridView1.CellDoubleClick
         Dim node As AdvancedDataGridView.TreeGridNode = TreeGridView1.CurrentNode
         If node Is Nothing OrElse node.Parent Is Nothing Then Exit Sub
-        Dim tags() As DataRow = dsTagsOfYear.Tables(FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
+        Dim tags() As DataRow = dsTagsOfYear.Tables(W23ACBLL.FinancialTag_BLL.Tables_finTag).Select("ElementName = '" & CEnvi.convSingleQuat(node.Cells(0).Value) & "' AND FrmType = '" & CEnvi.convSingleQuat(node.Cells(1).Value) & "'")
         objFinTagBLL = New W23ACBLL.FinancialTag_BLL
         With objFinTagBLL.Data_finTag
             .ID = If(tags.Length > 0, CInt(tags(0)("ID")), 0)
