@@ -533,7 +533,7 @@ Partial Public Class XmlStructureMas_BLL
     End Function
 
     ''' <summary>
-    ''' Takes no year. It merges CodeDescMaster_Table into the designation tables. Many methods
+    ''' Takes no year. It merges Country_Code_Master into the designation tables. Many methods
     ''' here return a table of that name, and each holds whatever the remote call for that
     ''' method produced.
     ''' </summary>
@@ -546,10 +546,10 @@ Partial Public Class XmlStructureMas_BLL
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form17 = RemotClass_Obj.GetData_CountryCodeMaster()
                 If dset_Form17 IsNot Nothing Then
-                    ' This method copies only CodeDescMaster_Table, even if the remote set
-                    ' holds other tables.
-                    If dset_Form17.Tables("CodeDescMaster_Table") IsNot Nothing Then
-                        Dim NewTable As DataTable = dset_Form17.Tables("CodeDescMaster_Table").Copy
+                    ' This method copies only the country table (the name the DALC gives it),
+                    ' even if the remote set holds other tables.
+                    If dset_Form17.Tables("Country_Code_Master") IsNot Nothing Then
+                        Dim NewTable As DataTable = dset_Form17.Tables("Country_Code_Master").Copy
                         NewTable.AcceptChanges()
                         ds.Tables.Add(NewTable)
                         ds.AcceptChanges()

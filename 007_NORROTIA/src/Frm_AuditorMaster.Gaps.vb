@@ -44,7 +44,9 @@ Partial Class Frm_AuditorMaster
             Return CLSCompny.c_CompId
         End Get
     End Property
+    ' Lists the countries in the address's country combo (choosing India lists the states).
     Private Sub LoadAddressData()
+        FillCountryCombo(cbocountry)
     End Sub
     Private MSG_6046 As Object
     Private MSG_AUDITOR_MASTER_VIDEO As Object

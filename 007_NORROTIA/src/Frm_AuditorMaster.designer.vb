@@ -1499,8 +1499,8 @@ Partial Class Frm_AuditorMaster
         Me.Grp_Tele.ResumeLayout(False)
         Me.Grp_Tele.PerformLayout()
         Me.cms_Search.ResumeLayout(False)
-        Me.lstvauditorlist = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.lstvauditorlist)
+        ' The auditor list is the one the screen shows.
+        Me.lstvauditorlist = Me.lvw_Search
         Me.btnclosebrnch = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnclosebrnch)
         Me.btntickauditc = New System.Windows.Forms.Panel()
@@ -1738,6 +1738,91 @@ Partial Class Frm_AuditorMaster
         Me.Controls.Add(Me.cboS1)
         Me.cmdSubmit = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.cmdSubmit)
+        ' The auditor's fields that validate() and Save() read, placed in the Auditor Info box.
+        '
+        'txtDisplayname
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.txtDisplayname)
+        Me.txtDisplayname.Location = New System.Drawing.Point(155, 99)
+        Me.txtDisplayname.Name = "txtDisplayname"
+        Me.txtDisplayname.Size = New System.Drawing.Size(220, 20)
+        Me.txtDisplayname.TabIndex = 111
+        Me.FraCompanyInfo.Controls.Add(Me.Label1)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(5, 103)
+        Me.Label1.Text = "Display Name"
+        '
+        'txtpan
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.txtpan)
+        Me.txtpan.Location = New System.Drawing.Point(155, 123)
+        Me.txtpan.Name = "txtpan"
+        Me.txtpan.Size = New System.Drawing.Size(220, 20)
+        Me.txtpan.TabIndex = 112
+        Me.FraCompanyInfo.Controls.Add(Me.Label2)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(5, 127)
+        Me.Label2.Text = "PAN"
+        '
+        'wtb_address
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.wtb_address)
+        Me.wtb_address.Location = New System.Drawing.Point(155, 147)
+        Me.wtb_address.Name = "wtb_address"
+        Me.wtb_address.Size = New System.Drawing.Size(220, 20)
+        Me.wtb_address.TabIndex = 113
+        Me.FraCompanyInfo.Controls.Add(Me.Label3)
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(5, 151)
+        Me.Label3.Text = "Address"
+        '
+        'wtb_City
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.wtb_City)
+        Me.wtb_City.Location = New System.Drawing.Point(155, 171)
+        Me.wtb_City.Name = "wtb_City"
+        Me.wtb_City.Size = New System.Drawing.Size(220, 20)
+        Me.wtb_City.TabIndex = 114
+        Me.FraCompanyInfo.Controls.Add(Me.Label4)
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(5, 175)
+        Me.Label4.Text = "City"
+        '
+        'cbocountry
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.cbocountry)
+        Me.cbocountry.Location = New System.Drawing.Point(155, 375)
+        Me.cbocountry.Name = "cbocountry"
+        Me.cbocountry.Size = New System.Drawing.Size(220, 20)
+        Me.cbocountry.TabIndex = 136
+        Me.FraCompanyInfo.Controls.Add(Me.Label5)
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(5, 379)
+        Me.Label5.Text = "Country"
+        '
+        'cbostate
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.cbostate)
+        Me.cbostate.Location = New System.Drawing.Point(155, 399)
+        Me.cbostate.Name = "cbostate"
+        Me.cbostate.Size = New System.Drawing.Size(220, 20)
+        Me.cbostate.TabIndex = 137
+        Me.FraCompanyInfo.Controls.Add(Me.Label6)
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(5, 403)
+        Me.Label6.Text = "State"
+        '
+        'txtpin
+        '
+        Me.FraCompanyInfo.Controls.Add(Me.txtpin)
+        Me.txtpin.Location = New System.Drawing.Point(155, 423)
+        Me.txtpin.Name = "txtpin"
+        Me.txtpin.Size = New System.Drawing.Size(220, 20)
+        Me.txtpin.TabIndex = 138
+        Me.FraCompanyInfo.Controls.Add(Me.Label7)
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(5, 427)
+        Me.Label7.Text = "PIN"
         Me.ResumeLayout(False)
 
     End Sub

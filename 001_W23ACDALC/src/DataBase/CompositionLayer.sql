@@ -5182,3 +5182,7 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- CompanyPeople
+-- The countries the address screens list (StateCountry.FillCountryCombo): India, under the id the
+-- auditor master saves it by (180).
+INSERT INTO [Country_Code_Master] ([id], [Field0], [Field10]) VALUES (180, 'IN', 'India');

@@ -144,32 +144,34 @@ Namespace CompanyPeople
             Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))).Where(Function(m) m <> "|"))
-            ' Display name, PAN, PIN and state are not placed on the screen: given here, the save goes through.
+            ' Every field the checks ask for is placed in the Auditor Info box; leaving a box checks it.
             For Each pair In {({"txtDisplayname", "Mehta"}), ({"wtb_Auditor_Int", "123456"}), ({"txtpan", "ABCDE1234F"}), ({"wtb_address", "1 Main Road"}), ({"wtb_City", "Pune"}), ({"txtpin", "411001"}), ({"wtb_Email", "audit@mehta.example"})}
-                Member(Of Control)(frm, pair(0)).Text = pair(1)
-                ' Leaving a box checks it.
-                If TypeOf Member(Of Control)(frm, pair(0)) Is WebControl.WebTextBox Then Member(Of WebControl.WebTextBox)(frm, pair(0)).ValidateText()
+                Dim box = Field(Of WebControl.WebTextBox)(frm, pair(0))
+                Assert.Same(Field(Of GroupBox)(frm, "FraCompanyInfo"), box.Parent)
+                box.Text = pair(1)
+                box.ValidateText()
             Next
-            Dim country = Member(Of WebControl.WebCombo)(frm, "cbocountry")
-            country.Items.Add("India")
-            country.ItemData.Add(180)
-            country.SelectedIndex = 0
-            Dim state = Member(Of WebControl.WebCombo)(frm, "cbostate")
-            state.Items.Add("Maharashtra")
-            state.ItemData.Add(27)
-            state.SelectedIndex = 0
+            Dim country = Field(Of WebControl.WebCombo)(frm, "cbocountry")
+            Dim until = Now.AddSeconds(10)
+            Do While country.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            country.SelectedIndex = country.Items.IndexOf("India")
+            Dim state = Field(Of WebControl.WebCombo)(frm, "cbostate")
+            state.SelectedIndex = state.Items.IndexOf("MAHARASHTRA")
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
             Dim reopened As New Frm_AuditorMaster
             reopened.Sendoption()
             Open(reopened)
-            Dim list = Member(Of ListView)(reopened, "lstvauditorlist")
-            Dim until = Now.AddSeconds(10)
+            Dim list = Field(Of ListView)(reopened, "lvw_Search")
+            until = Now.AddSeconds(10)
             Do While list.Items.Count = 0 AndAlso Now < until
                 Application.DoEvents()
             Loop
             Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
             Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+            Assert.Equal("411001|15|180", String.Join("|", Query("select Pin, StateId, CountryID from Address").Rows(0).ItemArray))
         End Sub
     End Class
 End Namespace
