@@ -59,6 +59,28 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub DirectorDetailsWithNeitherYesNorNoTickedAndNoSharesGivenAreSaved()
+            Query("insert into DesignationMas (Designation) values ('Director')")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
+            For round As Integer = 1 To 2
+                Dim frm As New frmdtsdirector
+                frm.sendoption()
+                Open(frm)
+                Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 0
+                If round = 2 Then
+                    Assert.Equal("7", Field(Of TextBox)(frm, "Text_Years").Text)
+                    Assert.False(Field(Of RadioButton)(frm, "btn_FistsubY").Checked OrElse Field(Of RadioButton)(frm, "btn_FistsubN").Checked)
+                    Exit For
+                End If
+                Field(Of TextBox)(frm, "Text_Years").Text = "7"
+                Field(Of TextBox)(frm, "Txt_Month").Text = "1"
+                Field(Of Button)(frm, "btn_save").PerformClick()
+                Application.DoEvents()
+            Next
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Details Added."))
+        End Sub
+
+        <Fact>
         Public Sub DesignationsSavedAreNumberedListedAndNotTakenTwice()
             Dim frm As New Frm_Designationmas
             Open(frm)
