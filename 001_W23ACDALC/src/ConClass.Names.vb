@@ -31,6 +31,8 @@ Partial Public Class ConClass
         If rest.StartsWith("where ") OrElse rest.StartsWith("order by ") Then Return "SELECT * FROM " & q
         ' A bare condition on that table ("GroupName LIKE 'x'").
         If System.Text.RegularExpressions.Regex.IsMatch(rest, "^(like |=|<|>|in ?\(|is |between |not )") Then Return "SELECT * FROM " & t & " WHERE " & q
+        ' Written without spaces ("Id=12", CertificateMaster_DALC.GetDetail).
+        If System.Text.RegularExpressions.Regex.IsMatch(lower, "^\w+(=|<|>)") Then Return "SELECT * FROM " & t & " WHERE " & q
         ' A bare key column, alone or joined with And, is a condition too (CHG_7_DALC.GetData's "Id And ...").
         If lower = "id" OrElse (firstWord = "id" AndAlso rest.StartsWith("and ")) Then Return "SELECT * FROM " & t & " WHERE " & q
         If lower.Contains(" from ") Then Return "SELECT " & q

@@ -10,8 +10,13 @@ Partial Public Class Frm_DirectorMas
             Return CLSCompny.c_CompId
         End Get
     End Property
-    Private Const mgsSavedSuccesMessage As String = ""
-    Private Const glStrTitle As String = ""
+    ' What a save tells the user, under the program's message caption.
+    Private Const mgsSavedSuccesMessage As String = "Director details saved successfully."
+    Private ReadOnly Property glStrTitle As String
+        Get
+            Return MessageTitle
+        End Get
+    End Property
     ' The table and columns DirectorMaster.GetDirectorList returns.
     Private Const CS_Table_dirMaster As String = "DirectorMast"
     Private Const CS_Table_DirMaster_Field_DINNO As String = "DIN"

@@ -20,6 +20,8 @@ Namespace CompanyPeople
             Dim row = Query("select DIN, FName, LName, PAN from DirectorMast").Rows.Cast(Of DataRow)().Single()
             Assert.Equal({"01234567", "Ravi", "Sharma", "ABCDE1234F"}, row.ItemArray.Select(Function(v) CStr(v)))
             Assert.Equal("Ravi", Member(Of ListView)(frm, "lvwDetails").Items(0).SubItems(3).Text)
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Director details saved successfully."))
         End Sub
 
         <Fact>
@@ -103,10 +105,19 @@ Namespace CompanyPeople
             Field(Of Control)(frm, "txt_formName").Text = "Rao & Co"
             Field(Of Control)(frm, "txt_DisplayName").Text = "Rao"
             Field(Of Control)(frm, "txt_Membrship").Text = "A12345"
+            Field(Of RadioButton)(frm, "rb_COA").Checked = True
+            Field(Of RadioButton)(frm, "rb_FW").Checked = True
             Field(Of Button)(frm, "btn_save").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Record saved successfully."))
             Assert.Equal("Rao|A12345", String.Join("|", Query("select DisplayName, Membrshp_Num from [20D_CertificateMaster]").Rows(0).ItemArray))
             Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
             Assert.Equal("A12345", item.SubItems(2).Text)
+            ' Opened from the list, the record shows its type and grade again and is saved as an update.
+            item.Selected = True
+            Invoke(frm, "Get_Detail")
+            Assert.True(Field(Of RadioButton)(frm, "rb_COA").Checked AndAlso Field(Of RadioButton)(frm, "rb_FW").Checked)
+            Assert.Equal("Update", Field(Of Button)(frm, "btn_save").Text)
         End Sub
 
         <Fact>
