@@ -304,8 +304,8 @@ Partial Public Class Frm_AuditorMaster
 
             Dim oDataset As DataSet
             Dim oAuditor As Object = New W23ACBLL.AuditorMaster
-            ' Late-bound call through Object to the overload that also takes the auditor id.
-            oDataset = oAuditor.GetAuditordata(mi_AuditorId, GlobaldtInstDate)
+            ' Late-bound call through Object to the BLL's detail read, which also takes the auditor id.
+            oDataset = oAuditor.Getdetail(mi_AuditorId, GlobaldtInstDate)
             If oDataset IsNot Nothing Then
                 Call Open_LstBranch_Click(oDataset)
             End If

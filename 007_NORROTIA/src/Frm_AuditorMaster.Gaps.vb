@@ -53,9 +53,34 @@ Partial Class Frm_AuditorMaster
     Private MSG_AUDITOR_TEXTDEL As Object
     Private MSG_MDI_ADDING_AUDITORLIST As Object
     Private MSG_U00040 As Object
-    Private NONE As Object
+    ' No selection, and the place of the first selected item.
+    Private Const NONE As Integer = 0
     Private NO_COMPANY_COLUMNS As Object
+    ' Shows the auditor chosen in the list: its row (table AuditorMaster) and its address (table
+    ' AuditorAddress, as AuditorMaster's GetDetail names it).
     Private Sub Open_LstBranch_Click(ByVal p1 As Object)
+        Dim ds As DataSet = CType(p1, DataSet)
+        If ds.Tables("AuditorMaster") Is Nothing OrElse ds.Tables("AuditorMaster").Rows.Count = 0 Then Exit Sub
+        Dim auditor As DataRow = ds.Tables("AuditorMaster").Rows(0)
+        wtb_auditor_name.Text = ReturnString(auditor("auditor_name"))
+        txtDisplayname.Text = ReturnString(auditor(ColName_DisplayName))
+        wtb_Auditor_Int.Text = ReturnString(auditor(ColName_MembershipNum))
+        txtpan.Text = ReturnString(auditor(ColName_PAN))
+        If ds.Tables("AuditorAddress") Is Nothing OrElse ds.Tables("AuditorAddress").Rows.Count = 0 Then Exit Sub
+        Dim address As DataRow = ds.Tables("AuditorAddress").Rows(0)
+        mi_AddressId = CInt(ReturnValue(address("Id"), 0))
+        wtb_address.Text = ReturnString(address("Line1"))
+        wtb_City.Text = ReturnString(address("City"))
+        txtpin.Text = ReturnString(address("Pin"))
+        wtb_Email.Text = ReturnString(address("email"))
+        wtb_Tele_No.Text = ReturnString(address("Phone"))
+        cbocountry.SelectedIndex = cbocountry.Items.IndexOf(GetCountryName(CInt(ReturnValue(address("CountryID"), 0))).Trim)
+        ' Save keeps an Indian state by its id and any other by its text.
+        If CInt(ReturnValue(address("StateId"), 0)) > 0 Then
+            cbostate.SelectedIndex = cbostate.Items.IndexOf(GetStateName(CInt(address("StateId"))))
+        Else
+            cbostate.Text = ReturnString(address("StateDetail"))
+        End If
     End Sub
     ' Loads the auditor list (on opening and after a save).
     Private Sub Panel_Load_DataBinding_DDL_LL()

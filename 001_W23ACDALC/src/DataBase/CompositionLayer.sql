@@ -5186,3 +5186,7 @@ CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialM
 -- The countries the address screens list (StateCountry.FillCountryCombo): India, under the id the
 -- auditor master saves it by (180).
 INSERT INTO [Country_Code_Master] ([id], [Field0], [Field10]) VALUES (180, 'IN', 'India');
+-- The auditor master's detail read (AuditorMaster_DALC.GetDetail) finds an auditor's address by
+-- auditor_id and address_id: the names of the link's AuditorMasterId and AddressID.
+ALTER TABLE [AuditorAddress] ADD COLUMN [auditor_id] INT GENERATED ALWAYS AS ([AuditorMasterId]) VIRTUAL;
+ALTER TABLE [AuditorAddress] ADD COLUMN [address_id] INT GENERATED ALWAYS AS ([AddressID]) VIRTUAL;

@@ -205,6 +205,11 @@ Namespace CompanyPeople
             Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
             Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
             Assert.Equal("411001|15|180", String.Join("|", Query("select Pin, StateId, CountryID from Address").Rows(0).ItemArray))
+            ' Chosen in the list, the auditor is shown again.
+            list.Items(0).Selected = True
+            Invoke(reopened, "fillauditorlist")
+            Assert.Equal({"Mehta and Co", "Mehta", "ABCDE1234F", "1 Main Road", "411001", "India", "MAHARASHTRA"},
+                         {"wtb_auditor_name", "txtDisplayname", "txtpan", "wtb_address", "txtpin", "cbocountry", "cbostate"}.Select(Function(n) Field(Of Control)(reopened, n).Text))
         End Sub
     End Class
 End Namespace
