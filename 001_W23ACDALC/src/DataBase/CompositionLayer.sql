@@ -5180,3 +5180,11 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- CompanyPeople
+-- The countries the address screens list (StateCountry.FillCountryCombo): India, under the id the
+-- auditor master saves it by (180).
+INSERT INTO [Country_Code_Master] ([id], [Field0], [Field10]) VALUES (180, 'IN', 'India');
+-- The auditor master's detail read (AuditorMaster_DALC.GetDetail) finds an auditor's address by
+-- auditor_id and address_id: the names of the link's AuditorMasterId and AddressID.
+ALTER TABLE [AuditorAddress] ADD COLUMN [auditor_id] INT GENERATED ALWAYS AS ([AuditorMasterId]) VIRTUAL;
+ALTER TABLE [AuditorAddress] ADD COLUMN [address_id] INT GENERATED ALWAYS AS ([AddressID]) VIRTUAL;

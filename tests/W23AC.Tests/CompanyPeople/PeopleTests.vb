@@ -20,6 +20,8 @@ Namespace CompanyPeople
             Dim row = Query("select DIN, FName, LName, PAN from DirectorMast").Rows.Cast(Of DataRow)().Single()
             Assert.Equal({"01234567", "Ravi", "Sharma", "ABCDE1234F"}, row.ItemArray.Select(Function(v) CStr(v)))
             Assert.Equal("Ravi", Member(Of ListView)(frm, "lvwDetails").Items(0).SubItems(3).Text)
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Director details saved successfully."))
         End Sub
 
         <Fact>
@@ -59,6 +61,28 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub DirectorDetailsWithNeitherYesNorNoTickedAndNoSharesGivenAreSaved()
+            Query("insert into DesignationMas (Designation) values ('Director')")
+            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
+            For round As Integer = 1 To 2
+                Dim frm As New frmdtsdirector
+                frm.sendoption()
+                Open(frm)
+                Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 0
+                If round = 2 Then
+                    Assert.Equal("7", Field(Of TextBox)(frm, "Text_Years").Text)
+                    Assert.False(Field(Of RadioButton)(frm, "btn_FistsubY").Checked OrElse Field(Of RadioButton)(frm, "btn_FistsubN").Checked)
+                    Exit For
+                End If
+                Field(Of TextBox)(frm, "Text_Years").Text = "7"
+                Field(Of TextBox)(frm, "Txt_Month").Text = "1"
+                Field(Of Button)(frm, "btn_save").PerformClick()
+                Application.DoEvents()
+            Next
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Details Added."))
+        End Sub
+
+        <Fact>
         Public Sub DesignationsSavedAreNumberedListedAndNotTakenTwice()
             Dim frm As New Frm_Designationmas
             Open(frm)
@@ -81,10 +105,19 @@ Namespace CompanyPeople
             Field(Of Control)(frm, "txt_formName").Text = "Rao & Co"
             Field(Of Control)(frm, "txt_DisplayName").Text = "Rao"
             Field(Of Control)(frm, "txt_Membrship").Text = "A12345"
+            Field(Of RadioButton)(frm, "rb_COA").Checked = True
+            Field(Of RadioButton)(frm, "rb_FW").Checked = True
             Field(Of Button)(frm, "btn_save").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.EndsWith("|Record saved successfully."))
             Assert.Equal("Rao|A12345", String.Join("|", Query("select DisplayName, Membrshp_Num from [20D_CertificateMaster]").Rows(0).ItemArray))
             Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
             Assert.Equal("A12345", item.SubItems(2).Text)
+            ' Opened from the list, the record shows its type and grade again and is saved as an update.
+            item.Selected = True
+            Invoke(frm, "Get_Detail")
+            Assert.True(Field(Of RadioButton)(frm, "rb_COA").Checked AndAlso Field(Of RadioButton)(frm, "rb_FW").Checked)
+            Assert.Equal("Update", Field(Of Button)(frm, "btn_save").Text)
         End Sub
 
         <Fact>
@@ -144,32 +177,39 @@ Namespace CompanyPeople
             Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Assert.Equal({"|Enter Audititor Name", "|Enter Display Name"}, Shown.Select(Function(m) m.Substring(m.IndexOf("|"c))).Where(Function(m) m <> "|"))
-            ' Display name, PAN, PIN and state are not placed on the screen: given here, the save goes through.
+            ' Every field the checks ask for is placed in the Auditor Info box; leaving a box checks it.
             For Each pair In {({"txtDisplayname", "Mehta"}), ({"wtb_Auditor_Int", "123456"}), ({"txtpan", "ABCDE1234F"}), ({"wtb_address", "1 Main Road"}), ({"wtb_City", "Pune"}), ({"txtpin", "411001"}), ({"wtb_Email", "audit@mehta.example"})}
-                Member(Of Control)(frm, pair(0)).Text = pair(1)
-                ' Leaving a box checks it.
-                If TypeOf Member(Of Control)(frm, pair(0)) Is WebControl.WebTextBox Then Member(Of WebControl.WebTextBox)(frm, pair(0)).ValidateText()
+                Dim box = Field(Of WebControl.WebTextBox)(frm, pair(0))
+                Assert.Same(Field(Of GroupBox)(frm, "FraCompanyInfo"), box.Parent)
+                box.Text = pair(1)
+                box.ValidateText()
             Next
-            Dim country = Member(Of WebControl.WebCombo)(frm, "cbocountry")
-            country.Items.Add("India")
-            country.ItemData.Add(180)
-            country.SelectedIndex = 0
-            Dim state = Member(Of WebControl.WebCombo)(frm, "cbostate")
-            state.Items.Add("Maharashtra")
-            state.ItemData.Add(27)
-            state.SelectedIndex = 0
+            Dim country = Field(Of WebControl.WebCombo)(frm, "cbocountry")
+            Dim until = Now.AddSeconds(10)
+            Do While country.Items.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+            Loop
+            country.SelectedIndex = country.Items.IndexOf("India")
+            Dim state = Field(Of WebControl.WebCombo)(frm, "cbostate")
+            state.SelectedIndex = state.Items.IndexOf("MAHARASHTRA")
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
             Dim reopened As New Frm_AuditorMaster
             reopened.Sendoption()
             Open(reopened)
-            Dim list = Member(Of ListView)(reopened, "lstvauditorlist")
-            Dim until = Now.AddSeconds(10)
+            Dim list = Field(Of ListView)(reopened, "lvw_Search")
+            until = Now.AddSeconds(10)
             Do While list.Items.Count = 0 AndAlso Now < until
                 Application.DoEvents()
             Loop
             Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
             Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+            Assert.Equal("411001|15|180", String.Join("|", Query("select Pin, StateId, CountryID from Address").Rows(0).ItemArray))
+            ' Chosen in the list, the auditor is shown again.
+            list.Items(0).Selected = True
+            Invoke(reopened, "fillauditorlist")
+            Assert.Equal({"Mehta and Co", "Mehta", "ABCDE1234F", "1 Main Road", "411001", "India", "MAHARASHTRA"},
+                         {"wtb_auditor_name", "txtDisplayname", "txtpan", "wtb_address", "txtpin", "cbocountry", "cbostate"}.Select(Function(n) Field(Of Control)(reopened, n).Text))
         End Sub
     End Class
 End Namespace
