@@ -173,7 +173,7 @@ Partial Public Class frm_ShareAllotment
   ''' Loads the ShareIncDecDetail dataset when btnDelete is clicked, using the same load pattern as
   ''' init_cmbCompany.
   ''' </summary>
-  Private Sub init_dtgrdCapitalDetails() Handles btnDelete.Click
+  Private Sub init_dtgrdCapitalDetails()
     m_oBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
     If (m_oShareIncDecDetail_DS IsNot Nothing) Then
       m_oShareIncDecDetail_DS = Nothing

@@ -248,7 +248,7 @@ Partial Public Class frm_ShareAllotment
     ''' Saves only after isValidation passes, then refreshes through qjr with the board meeting tab.
     ''' The refresh comes after InsertShareAllotment, so it can see the new qin.
     ''' </summary>
-    Private Sub btnAddNewAllotment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click, __ne77b9a9ae9e30b0dbdb6f510.Click, __necabcf9456f655b8133caeb0.CellValueChanged, __necabcf9456f655b8133caeb0.DataError
+    Private Sub btnAddNewAllotment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click, __ne77b9a9ae9e30b0dbdb6f510.Click
         If isValidation() = True Then
             InsertShareAllotment()
             qjb = TAB_SHARE_BOARD_MEETING
@@ -485,7 +485,7 @@ Partial Public Class frm_ShareAllotment
     ''' Cancel, a grid data error and entering a grid cell all refresh through qjr with the board
     ''' meeting tab.
     ''' </summary>
-    Private Sub btnCancel_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __n67586e98fad27da0b9968bc0.Click, __ndffc5883aeb580c84ea339b2.DataError, __ndffc5883aeb580c84ea339b2.CellEnter
+    Private Sub btnCancel_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __n67586e98fad27da0b9968bc0.Click
         qjb = TAB_SHARE_BOARD_MEETING
         qjr(qjb)
 

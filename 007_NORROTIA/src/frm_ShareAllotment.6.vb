@@ -69,7 +69,7 @@ Partial Public Class frm_ShareAllotment
     End Sub
 
 
-    Private Sub _Click_SaveNote(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _SaveNote.Click
+    Private Sub _Click_SaveNote(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _SaveNote.Click, btndelete.Click
 
         m_Shows()
 
@@ -81,7 +81,7 @@ Partial Public Class frm_ShareAllotment
             If Not dsView.Tables(0) Is Nothing Then
                 If dsView.Tables(0).Rows.Count > 0 Then
                     result = MessageBox.Show("Share Allotment date still used.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                ElseIf _GroupBLL.deletedataAllotment(CInt(mcb_YearEnd.ItemData(mcb_YearEnd.SelectedIndex)), vvs, objException) Then
+                ElseIf _GroupBLL.deletedataAllotment(CInt(__n4d7b3ef7300acf70c892d832.ItemData(__n4d7b3ef7300acf70c892d832.SelectedIndex)), vvs, objException) Then
                     result = MessageBox.Show("Share Allotment date success.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If

@@ -52,9 +52,32 @@ Partial Class frm_ShareAllotment
     Private _bTRtotalfeesOrigincsafterBonus_Id As Object
     Private _pointsign As Object
     Private _scur As Object
+    ''' <summary>The allotments saved for the share class p1 (its id), with their applicant and serial, in the allotted grid.</summary>
     Private Sub call_dtgrdCapitalDetails(ByVal p1 As Object)
+        __ndffc5883aeb580c84ea339b2.Rows.Clear()
+        Dim q As New Dictionary(Of String, String) From {{"Share_Allotment", "SELECT a.*, m.ApplicationNo, m.FirstApplicantName FROM Share_Allotment a LEFT JOIN ShareSchemeApp_Master m ON m.Id = a.ShareAppMasterId WHERE a.Delflag = 0 ORDER BY a.FlagN3"}}
+        Dim ds As DataSet = New W23ACDALC.BaseDALC(g_sConnstring).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
+        If ds Is Nothing OrElse ds.Tables("Share_Allotment") Is Nothing Then Exit Sub
+        For Each r As DataRow In ds.Tables("Share_Allotment").Select("AuthcapialMasterId = " & CInt(p1))
+            __ndffc5883aeb580c84ea339b2.Rows.Add(True, NullToValue(r("ApplicationNo"), ""), NullToValue(r("FirstApplicantName"), ""), NullToValue(r("FlagN3"), 0), NullToValue(r("ShareAllotted"), 0))
+        Next
     End Sub
+    ''' <summary>The applications for the share class p1 (its id) not yet allotted, in the applicant grid; each row's Tag is the allotment the save adds.</summary>
     Private Sub call_dtgrdFounder(ByVal p1 As Object)
+        __necabcf9456f655b8133caeb0.Rows.Clear()
+        Dim q As New Dictionary(Of String, String) From {{"ShareSchemeApp_Master", "SELECT * FROM ShareSchemeApp_Master"}}
+        Dim ds As DataSet = New W23ACDALC.BaseDALC(g_sConnstring).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
+        If ds Is Nothing OrElse ds.Tables("ShareSchemeApp_Master") Is Nothing Then Exit Sub
+        For Each r As DataRow In ds.Tables("ShareSchemeApp_Master").Select("Categoryofshares = " & CInt(p1) & " AND IsShareAlloted = 0 AND DelFlag = 0")
+            Dim allotted As Boolean = False
+            For Each g As DataGridViewRow In __ndffc5883aeb580c84ea339b2.Rows
+                allotted = allotted OrElse CStr(g.Cells(1).Value) = CStr(NullToValue(r("ApplicationNo"), ""))
+            Next
+            If allotted Then Continue For
+            Dim a As New W23ACEntity.ShareAllotment With {.AuthcapialMasterId = CInt(p1), .ShareAppMasterId = CLng(r("Id")), .ShareAllotted = Val(NullToValue(r("ShareApplied"), ""))}
+            Dim i As Integer = __necabcf9456f655b8133caeb0.Rows.Add(False, NullToValue(r("ApplicationNo"), ""), NullToValue(r("FirstApplicantName"), ""), "", a.ShareAllotted)
+            __necabcf9456f655b8133caeb0.Rows(i).Tag = a
+        Next
     End Sub
     Private Sub clear_dtgrdCapitalAllot()
     End Sub
@@ -111,6 +134,11 @@ Partial Class frm_ShareAllotment
     Private nDtgrdWasa2mnVeryLowHeight As Object
     Private nPnlFounderHeight As Object
     Private nPnlFounderVeryLowHeight As Object
+    ''' <summary>Refreshes the board meeting tab for the share class chosen: its allotments, then its applications still to allot.</summary>
     Private Sub qjr(ByVal p1 As Object)
+        If __n4d7b3ef7300acf70c892d832.SelectedIndex < 0 Then Exit Sub
+        qim = CInt(__n4d7b3ef7300acf70c892d832.ItemData(__n4d7b3ef7300acf70c892d832.SelectedIndex))
+        call_dtgrdCapitalDetails(qim)
+        call_dtgrdFounder(qim)
     End Sub
 End Class

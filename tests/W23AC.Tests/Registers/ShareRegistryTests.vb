@@ -144,6 +144,33 @@ Namespace Registers
         End Sub
 
         <Fact>
+        Public Sub AllotmentListsTheClasssApplicationsSavesTheTickedOnesAndShowsThemAsAllotted()
+            SaveShareClass("Equity A")
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicationNo, FirstApplicantName, Categoryofshares, ShareApplied) VALUES ('A-1', 'R Sharma', 1, '100')", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Member(Of WebCombo)(frm, "__n4d7b3ef7300acf70c892d832").SelectedIndex = 0
+            Dim applicants = Member(Of DataGridView)(frm, "__necabcf9456f655b8133caeb0")
+            Assert.True(applicants.Visible AndAlso applicants.Parent IsNot frm)
+            Assert.Equal("R Sharma", CStr(applicants.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value))
+            applicants.Rows(0).Cells(0).Value = True
+            Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = "BM-1"
+            Member(Of DateTimePicker)(frm, "__nef6cbd2161eaea7943ce8693").Checked = True
+            Member(Of DateTimePicker)(frm, "__nf299791cddd3d6664f667084").Checked = True
+            Member(Of WebTextBox)(frm, "__nf9535535516e208e35e9c0e7").Text = "100"
+            Member(Of WebTextBox)(frm, "__n1f18d650d205d71d934c3646").Text = "100"
+            Member(Of Button)(frm, "btnsave").PerformClick()
+            Pump()
+            Assert.Equal("BM-1", CStr(Rows("SELECT BoardMeetingNumber FROM SBMeet").Rows(0)(0)))
+            Assert.Equal(100.0, CDbl(Rows("SELECT ShareAllotted FROM Share_Allotment WHERE ShareAppMasterId = 1").Rows(0)(0)))
+            Assert.Equal(0, applicants.Rows.Count)
+            Dim allotted = Member(Of DataGridView)(frm, "__ndffc5883aeb580c84ea339b2").Rows.Cast(Of DataGridViewRow).Single()
+            Assert.Equal({"R Sharma", "100"}, {CStr(allotted.Cells(2).Value), CStr(allotted.Cells(4).Value)})
+        End Sub
+
+        <Fact>
         Public Sub SharePaymentDetailOpensOnce()
             Dim frm = Open(New frm_SharePaymentDetail)
             Dim count As Integer = frm.Controls.Count
