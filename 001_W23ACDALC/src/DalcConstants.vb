@@ -408,7 +408,7 @@ End Class
 
 Friend NotInheritable Class RegisterMBP_42
     Public Const TAB_NAME_M42 As String = "tbl_RegisterMBP_42"
-    Public Const COMP_ID_M42 As String = "Dateofmeeting"
+    Public Const COMP_ID_M42 As String = "dateofInterst"
 End Class
 
 Friend NotInheritable Class TransactionMBP4

@@ -934,6 +934,18 @@ Partial Class RegisterMBP_4
         Next
         Me.DataGridMBP_4ii = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DataGridMBP_4ii)
+        ' The five columns UpdatedReasonMBP4ii and LoadData4ii read by index; the date of interest is a calendar cell.
+        For Each c As String In {"Id", "NameofCom", "NameDirector", "NatureConsern"}
+            Me.DataGridMBP_4ii.Columns.Add(c, c)
+        Next
+        Me.DataGridMBP_4ii.Columns.Add(New GenericDataGridView.GenericDataGridView.CalendarColumn With {.Name = "dateofInterst", .HeaderText = "dateofInterst"})
+        ' Both register grids beside the tabs, the contracts above the second grid.
+        Me.DgvDirconcerned.Location = New System.Drawing.Point(720, 50)
+        Me.DgvDirconcerned.Size = New System.Drawing.Size(560, 400)
+        Me.DataGridMBP_4ii.Location = New System.Drawing.Point(720, 460)
+        Me.DataGridMBP_4ii.Size = New System.Drawing.Size(560, 200)
+        Me.DgvDirconcerned.BringToFront()
+        Me.DataGridMBP_4ii.BringToFront()
         Me.DgProducts = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DgProducts)
         Me.Label3 = New System.Windows.Forms.Label()

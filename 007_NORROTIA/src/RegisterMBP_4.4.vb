@@ -106,7 +106,7 @@ Partial Public Class RegisterMBP_4
     End Sub
 
     ''' <summary>
-    ''' Clears the grid and rebuilds it from the "MBP_4ii" table, one grid row per DataRow; when the
+    ''' Clears the grid and rebuilds it from the tbl_RegisterMBP_42 table, one grid row per DataRow; when the
     ''' dataset or table is absent the grid is simply left empty.
     ''' </summary>
     Private Sub LoadData4ii() Handles BtnLoad4ii.Click
@@ -115,20 +115,18 @@ Partial Public Class RegisterMBP_4
         ' Clear and each Add appends at the end.
         Dim r = 0
         If dtw IsNot Nothing Then
-            If dtw.Tables("MBP_4ii") IsNot Nothing Then
-                For Each dr As DataRow In dtw.Tables("MBP_4ii").Rows
+            If dtw.Tables("tbl_RegisterMBP_42") IsNot Nothing Then
+                For Each dr As DataRow In dtw.Tables("tbl_RegisterMBP_42").Rows
                     DataGridMBP_4ii.Rows.Add()
                     DataGridMBP_4ii.Rows(r).Cells(0).Value = dr("Id")
-                    DataGridMBP_4ii.Rows(r).Cells(1).Value = dr("nameofComp")
-                    DataGridMBP_4ii.Rows(r).Cells(2).Value = dr("noOfshared")
-                    DataGridMBP_4ii.Rows(r).Cells(3).Value = dr("nameOfDIrector")
-                    DataGridMBP_4ii.Rows(r).Cells(3).Value = dr("natureConcerned")
+                    DataGridMBP_4ii.Rows(r).Cells(1).Value = NZ(dr("NameofCom"))
+                    DataGridMBP_4ii.Rows(r).Cells(2).Value = NZ(dr("NameDirector"))
+                    DataGridMBP_4ii.Rows(r).Cells(3).Value = NZ(dr("NatureConsern"))
                     ' Only a stored number above zero is treated as a date; it goes through
-                    ' NumberToDate and is shown as dd/MM/yyyy with day and month padded to two
-                    ' digits, while zero or a negative value shows an empty string.
-                    If dr("interestFrmdirect") > 0 Then
-                        Dim Newdate As Decimal = dr("interestFrmdirect")
-                        DataGridMBP_4ii.Rows(r).Cells(4).Value = NumberToDate(Newdate).Date.ToString("dd/MM/yyyy")
+                    ' NumberToDate, while zero or a negative value shows an empty string.
+                    If dr("dateofInterst") > 0 Then
+                        Dim Newdate As Decimal = dr("dateofInterst")
+                        DataGridMBP_4ii.Rows(r).Cells(4).Value = NumberToDate(Newdate).Date
                     Else
                         DataGridMBP_4ii.Rows(r).Cells(4).Value = ""
                     End If

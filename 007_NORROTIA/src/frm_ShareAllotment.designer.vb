@@ -1810,10 +1810,10 @@ Partial Class frm_ShareAllotment
         Dim captions() As String = {"Category of Share", "Board Meeting Number", "Date of Board Meeting", "Date of Allotment", "Shares to be Allotted", "Shares Allotted", "Shares per Certificate"}
         Dim inputs() As System.Windows.Forms.Control = {Me.__n4d7b3ef7300acf70c892d832, Me.__n01ba4719c80b6fe911b091a7, Me.__nef6cbd2161eaea7943ce8693, Me.__nf299791cddd3d6664f667084, Me.__n9652595f37edd08c51dfa265, Me.__n1f18d650d205d71d934c3646, Me.__nf9535535516e208e35e9c0e7}
         For i As Integer = 0 To inputs.Length - 1
-            Dim lbl As New System.Windows.Forms.Label With {.AutoSize = True, .BackColor = System.Drawing.Color.Transparent, .Font = New System.Drawing.Font("Tahoma", 8.0!), .Location = New System.Drawing.Point(560, 13 + 28 * i), .Text = captions(i)}
+            Dim lbl As New System.Windows.Forms.Label With {.AutoSize = True, .BackColor = System.Drawing.Color.Transparent, .Font = New System.Drawing.Font("Tahoma", 8.0!), .Location = New System.Drawing.Point(650, 13 + 28 * i), .Text = captions(i)}
             Me.GradientPanel1.Controls.Add(lbl)
             inputs(i).Font = New System.Drawing.Font("Tahoma", 8.0!)
-            inputs(i).Location = New System.Drawing.Point(710, 10 + 28 * i)
+            inputs(i).Location = New System.Drawing.Point(800, 10 + 28 * i)
             inputs(i).Size = New System.Drawing.Size(200, 21)
             inputs(i).TabIndex = 200 + i
             Me.GradientPanel1.Controls.Add(inputs(i))
@@ -1826,13 +1826,13 @@ Partial Class frm_ShareAllotment
         Me.__nf299791cddd3d6664f667084.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.__nf299791cddd3d6664f667084.CustomFormat = "dd/MM/yyyy"
         Me.__nffe679bb831c95b67dc17819.Text = "Single certificate"
-        Me.__nffe679bb831c95b67dc17819.Location = New System.Drawing.Point(920, 180)
+        Me.__nffe679bb831c95b67dc17819.Location = New System.Drawing.Point(1010, 180)
         Me.__nffe679bb831c95b67dc17819.AutoSize = True
         Me.GradientPanel1.Controls.Add(Me.__nffe679bb831c95b67dc17819)
         Me.__nffe679bb831c95b67dc17819.BringToFront()
-        Me.__necabcf9456f655b8133caeb0.Location = New System.Drawing.Point(560, 210)
+        Me.__necabcf9456f655b8133caeb0.Location = New System.Drawing.Point(650, 210)
         Me.__necabcf9456f655b8133caeb0.Size = New System.Drawing.Size(560, 220)
-        Me.__ndffc5883aeb580c84ea339b2.Location = New System.Drawing.Point(560, 440)
+        Me.__ndffc5883aeb580c84ea339b2.Location = New System.Drawing.Point(650, 440)
         Me.__ndffc5883aeb580c84ea339b2.Size = New System.Drawing.Size(560, 180)
         Me.__ndffc5883aeb580c84ea339b2.ReadOnly = True
         For Each g As System.Windows.Forms.DataGridView In {Me.__necabcf9456f655b8133caeb0, Me.__ndffc5883aeb580c84ea339b2}

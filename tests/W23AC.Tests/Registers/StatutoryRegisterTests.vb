@@ -132,6 +132,30 @@ Namespace Registers
             Assert.Equal(1, Rows("SELECT * FROM tbl_RegisterMBP_4").Rows.Count)
         End Sub
         <Fact>
+        Public Sub ContractsRegistersSecondGridSavesItsRowsAndListsThemAgain()
+            Dim frm = Open(New RegisterMBP_4)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i = 1 To 10
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
+            Dim grid = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "Orion Ltd"
+            row.Cells(2).Value = "K Iyer"
+            row.Cells(4).Value = New Date(2026, 6, 1)
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_42")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260601L, CLng(saved.Rows(0)("dateofInterst")))
+            Assert.Equal({"Orion Ltd", "K Iyer"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
+            Assert.Equal(New Date(2026, 6, 1), CDate(grid.Rows(0).Cells(4).Value))
+        End Sub
+        <Fact>
         Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
             Dim frm = Open(New FormSH_6)
             frm.sendoption(0, 0)
