@@ -37,6 +37,8 @@ Partial Public Class ConClass
         If q.EndsWith(".*") AndAlso Not q.Contains(",") Then Return "SELECT " & q & " FROM " & q.Substring(0, q.Length - 2)
         ' One column of the table named, given as "Table.Column" ("Company.Status" of Company).
         If t <> "" AndAlso q.StartsWith(t & ".", StringComparison.OrdinalIgnoreCase) AndAlso System.Text.RegularExpressions.Regex.IsMatch(q, "^[\w\.]+$") Then Return "SELECT " & q & " FROM " & t
+        ' A bare name is an Access saved query ("AuthCapLst"): its rows, as the schema's view of that name.
+        If System.Text.RegularExpressions.Regex.IsMatch(q, "^\w+$") Then Return "SELECT * FROM " & q
         Return q
     End Function
 End Class

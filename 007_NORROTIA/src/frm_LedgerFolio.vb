@@ -156,9 +156,11 @@ Public Class frm_LedgerFolio
     ''' </summary>
     Private Sub frm_LedgerFolio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
-        ' The header style has no font of its own; Mono's grid paints headers only with the
+        ' The header and cell styles have no font of their own; Mono's grid paints only with the
         ' style's font, where .NET falls back to the grid's.
-        If grd_LedgerFolio.ColumnHeadersDefaultCellStyle.Font Is Nothing Then grd_LedgerFolio.ColumnHeadersDefaultCellStyle.Font = grd_LedgerFolio.Font
+        For Each style As DataGridViewCellStyle In {grd_LedgerFolio.ColumnHeadersDefaultCellStyle, grd_LedgerFolio.DefaultCellStyle}
+            If style.Font Is Nothing Then style.Font = grd_LedgerFolio.Font
+        Next
     End Sub
     ''' <summary>
     ''' Loads the authorised-capital rows into dsShareAllot; FillCmbCtegory, GenerateLedgerFolio and

@@ -5182,3 +5182,32 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- Registers (ledger folio): the allotments the ledger folio makes certificates from, the Access saved query
+-- AuthCapLst: each allotment (its id also as ShareAllotmentId) with its holder (ApplicantMasterId, UniqueIdentNo)
+-- and its board meeting's certificate setting: CertificType 1 (one certificate of all the shares) or 2
+-- (certificates of SharePerCertific shares, NoofCertific of them, RemainingShare in a last one).
+CREATE VIEW [AuthCapLst] AS SELECT a.*, a.[Id] AS [ShareAllotmentId], IFNULL(m.[ApplicantMasterId], 0) AS [ApplicantMasterId], p.[UniqueIdentNo],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 1 ELSE 2 END AS [CertificType],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN CAST(a.[ShareAllotted] AS INTEGER) ELSE s.[SBMeet_NoofSharePerCertif] END AS [SharePerCertific],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 1 ELSE CAST(a.[ShareAllotted] AS INTEGER) / s.[SBMeet_NoofSharePerCertif] END AS [NoofCertific],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 0 ELSE CAST(a.[ShareAllotted] AS INTEGER) % s.[SBMeet_NoofSharePerCertif] END AS [RemainingShare]
+  FROM [Share_Allotment] a LEFT JOIN [SBMeet] s ON s.[Id] = a.[ShareBoardMeetingId] LEFT JOIN [ShareApplicationMaster] m ON m.[Id] = a.[ShareAppMasterId] LEFT JOIN [ApplicantMaster] p ON p.[Id] = m.[ApplicantMasterId]
+  WHERE a.[Delflag] = 0;
+-- The ledger folio's list (GetDataListsplist): each certificate with its holder's unique number, its distinctive
+-- numbers as one text, whether it was transferred (none yet) and the nominal value per share of its class.
+CREATE VIEW [vShareLedgerFolioUpdatedsplist] AS SELECT f.*, p.[UniqueIdentNo], IFNULL(f.[DistinctiveNoFrom], '') || ' - ' || IFNULL(f.[DistinctiveNoTo], '') AS [DistinctiveNo],
+  0 AS [IsTransfer], IFNULL(c.[Nomvaluepershr], 0) AS [AmtPerShare], NULL AS [SHARESAHFADD]
+  FROM [ShareLedgerFolio] f LEFT JOIN [ApplicantMaster] p ON p.[Id] = f.[ApplicantMasterId] LEFT JOIN [AuthCapitalMaster] c ON c.[Id] = f.[AuthcapialMasterId] WHERE f.[Delflag] = 0;
+-- The holder's alternate address the list joins (no screen records one yet).
+ALTER TABLE [Address] ADD COLUMN [AlternateAddressLine1] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AlternateAddressLine2] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AtlernateAddressLine3] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AlternateCountry] INT DEFAULT 0;
+-- The ledger's largest certificate, folio and distinctive numbers are read per class as ShareAuthCapitalId,
+-- the distinctive number as Distinctive, the certificate number as CertificF: a new folio row keeps its
+-- class (AuthcapialMasterId), its last distinctive number (DistinctiveNoTo) and its certificate there too.
+ALTER TABLE [ShareLedgerFolio] ADD COLUMN [Distinctive] TEXT COLLATE NOCASE;
+ALTER TABLE [ShareLedgerFolio] ADD COLUMN [CertificF] TEXT COLLATE NOCASE;
+CREATE TRIGGER [ShareLedgerFolio_ShareAuthCapitalId] AFTER INSERT ON [ShareLedgerFolio] BEGIN
+  UPDATE [ShareLedgerFolio] SET [ShareAuthCapitalId] = NEW.[AuthcapialMasterId], [Distinctive] = NEW.[DistinctiveNoTo], [CertificF] = NEW.[CertificNo] WHERE [Id] = NEW.[Id];
+END;

@@ -220,6 +220,35 @@ Namespace Registers
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
         End Sub
         <Fact>
+        Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
+            SaveShareClass("Equity A")
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim db As New W23ACDALC.BaseDALC(1)
+            Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied) VALUES (1, 'A-1', 1, '100')", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '1', '1')", ex))
+            Dim bll As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
+            bll.DataShareBoardMeeting.AuthcapialMasterId = 1
+            bll.AddShareBoardMeeting_AsParent()
+            bll.DataShareAllotment.AuthcapialMasterId = 1
+            bll.DataShareAllotment.ShareAppMasterId = 1
+            bll.DataShareAllotment.ShareAllotted = 100
+            bll.DataShareAllotment.DateofAllotment = 20260501
+            bll.AddShareAllotment_AsChild()
+            bll.AddShareBoardMeeting_MBP1()
+            Assert.True(bll.Insert(ex, 1))
+            For pass As Integer = 1 To 2
+                Dim frm = Open(New frm_LedgerFolio)
+                frm.Sendoption("Update", 0)
+                frm.Show()
+                Member(Of WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
+                Pump()
+                Dim row = Member(Of DataGridView)(frm, "grd_LedgerFolio").Rows.Cast(Of DataGridViewRow).Single()
+                Assert.Equal({"S Menon_U-1", "F001", "100", "1", "1 - 100"}, {1, 3, 4, 5, 6}.Select(Function(i) CStr(row.Cells(i).Value)).ToArray())
+            Next
+            Assert.Equal(1, Rows("SELECT * FROM ShareLedgerFolio").Rows.Count)
+        End Sub
+        <Fact>
         Public Sub LedgerFolioListsTheShareClasses()
             SaveShareClass("Equity A")
             Dim frm = Open(New frm_LedgerFolio)
