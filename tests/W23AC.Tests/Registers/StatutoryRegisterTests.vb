@@ -102,6 +102,23 @@ Namespace Registers
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
         <Fact>
+        Public Sub ChargeExcelLayoutFillsTheWorkbookFromTheSavedRows()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim shipped As String = IO.Path.Combine(Application.StartupPath, "templete.xls")
+            If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "templete.xls"), shipped)
+            Dim frm = Open(New FrmCHGExcel)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim dso As Object = AllControls(frm).First(Function(c) c.GetType().Name = "AxFramerControl")
+            For i As Integer = 1 To 50
+                Pump()
+                If dso.ActiveDocument IsNot Nothing AndAlso CStr(dso.ActiveDocument.ActiveSheet.Range("B9").Value) <> "" Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Dim sheet As Object = dso.ActiveDocument.ActiveSheet
+            Assert.Equal({"CH-7", "'01/04/2026", "500000", "State Bank"}, {"B9", "C9", "G9", "H9"}.Select(Function(c) CStr(sheet.Range(c).Value)).ToArray())
+        End Sub
+        <Fact>
         Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
             Dim frm = Open(New RegisterMBP_4)
             frm.sendoption(0, 0)
