@@ -32,7 +32,7 @@ Public Class FormSH_3Excel
     ''' </summary>
     Dim dtTo As Int32, dtFrom As Int32, rowCount As Integer
     ''' <summary>
-    ''' Result of the last LoadMasterData call; load_getdataInExcel writes its "tbl_tb" table into
+    ''' Result of the last LoadMasterData call; load_getdataInExcel writes its "T" table into
     ''' the sheet.
     ''' </summary>
     Dim dsData As DataSet
@@ -331,7 +331,7 @@ Public Class FormSH_3Excel
     End Sub
 
     ''' <summary>
-    ''' Writes each row of dsData's "tbl_tb" table into the sheet from row 2 down. Column A gets the
+    ''' Writes each row of dsData's "T" table into the sheet from row 2 down. Column A gets the
     ''' running number grc - 1 (sheet row 4 shows 3), C to V get the fields, and B gets the id last.
     ''' Nothing is written when dsData or the table is missing, and rows below the last record are
     ''' left as they are.
@@ -352,7 +352,7 @@ Public Class FormSH_3Excel
         Dim row As DataRow
 
         If Not dsData Is Nothing Then
-            If dsData.Tables("tbl_tb") Is Nothing = False Then
+            If dsData.Tables("T") Is Nothing = False Then
 
                 xlBook = docFramer.ActiveDocument
                 xlSheet = xlBook.ActiveSheet
@@ -362,7 +362,7 @@ Public Class FormSH_3Excel
                 Dim rdDateIssue As Decimal
                 Dim rdExpary As Decimal
                 Dim rdDateJoning As Decimal
-                For Each row In dsData.Tables("tbl_tb").Rows
+                For Each row In dsData.Tables("T").Rows
 
                     ' A row that throws is left partly written, but grc still advances, so each
                     ' later record keeps its own sheet row.

@@ -392,17 +392,17 @@ Public Class FormSH_6_Excel
         End Try
         Dim i As Integer = 2000
         If Not dtsheet_sh2 Is Nothing Then
-            If Not dtsheet_sh2.Tables("Non_variation") Is Nothing Then
+            If Not dtsheet_sh2.Tables("Form_SH6") Is Nothing Then
                 wb = CType(FramerControlItem.ActiveDocument, Excel.Workbook)
                 ws = CType(wb.ActiveSheet, Excel.Worksheet)
 
-                For Each dr As DataRow In dtsheet_sh2.Tables("Non_variation").Rows
+                For Each dr As DataRow In dtsheet_sh2.Tables("Form_SH6").Rows
                     Try
                         ws.Range("c" & CStr(i)).Value = CStr(i - 2000)
-                        ws.Range("m" & CStr(i)).Value = catc_excel_rowEx(dr("NameGarantee"), "Detail1")
-                        ws.Range("n" & CStr(i)).Value = catc_excel_rowEx(dr("NumberOption"), "sh_1_Excel")
-                        If catc_excel_rowEx(dr("DateOptionVisted"), "Detail1") > 0 Then
-                            Dim dateExcel As Decimal = catc_excel_rowEx(dr("DateOptionVisted"), "Detail1")
+                        ws.Range("m" & CStr(i)).Value = catc_excel_rowEx(dr("Name_of_the_Grant"), "Detail1")
+                        ws.Range("n" & CStr(i)).Value = catc_excel_rowEx(dr("Number_of_Options_granted_to_the_Transferee"), "sh_1_Excel")
+                        If catc_excel_rowEx(dr("Date_on_which_the_Option_Vested"), "Detail1") > 0 Then
+                            Dim dateExcel As Decimal = catc_excel_rowEx(dr("Date_on_which_the_Option_Vested"), "Detail1")
                             ' Dates are written as text with a leading apostrophe, so Excel keeps
                             ' the "yyyy-MM-dd" string instead of turning it into a date serial;
                             ' InsertValidate and GetDataFromExcel parse this text back.
@@ -412,22 +412,22 @@ Public Class FormSH_6_Excel
                             ' GetDataFromExcel turns back into 0.
                             ws.Range("e" & CStr(i)).Value = ""
                         End If
-                        ws.Range("f" & CStr(i)).Value = catc_excel_rowEx(dr("ExcerisedPeriod"), "Detail1")
-                        If catc_excel_rowEx(dr("DateonExcersised"), "Detail1") > 0 Then
-                            Dim dateExcel As Decimal = catc_excel_rowEx(dr("DateonExcersised"), "Detail1")
+                        ws.Range("f" & CStr(i)).Value = catc_excel_rowEx(dr("Exercise_Period"), "Detail1")
+                        If catc_excel_rowEx(dr("Date_on_which_the_Option_was_Exercised"), "Detail1") > 0 Then
+                            Dim dateExcel As Decimal = catc_excel_rowEx(dr("Date_on_which_the_Option_was_Exercised"), "Detail1")
                             ws.Range("g" & CStr(i)).Value = "'" & UtilHelper.NumberToDate(dateExcel).Date.ToString("yyyy-MM-dd")
                         Else
                             ws.Range("g" & CStr(i)).Value = ""
                         End If
-                        ws.Range("h" & CStr(i)).Value = catc_excel_rowEx(dr("optionExersised"), "sh_1_Excel")
-                        ws.Range("p" & CStr(i)).Value = catc_excel_rowEx(dr("ExcerisePrice"), "Detail1")
-                        ws.Range("q" & CStr(i)).Value = catc_excel_rowEx(dr("NumberOfshare"), "sh_1_Excel")
-                        ws.Range("r" & CStr(i)).Value = catc_excel_rowEx(dr("FollionoReg"), "Detail1")
-                        ws.Range("s" & CStr(i)).Value = catc_excel_rowEx(dr("LockInPeriod"), "Detail1")
-                        ws.Range("t" & CStr(i)).Value = catc_excel_rowEx(dr("Optionlapesed"), "sh_1_Excel")
-                        ws.Range("u" & CStr(i)).Value = catc_excel_rowEx(dr("TotalNumoption"), "sh_1_Excel")
-                        ws.Range("v" & CStr(i)).Value = catc_excel_rowEx(dr("AmountFofited"), "Detail1")
-                        ws.Range("x" & CStr(i)).Value = catc_excel_rowEx(dr("AnyVariationterm"), "Detail1")
+                        ws.Range("h" & CStr(i)).Value = catc_excel_rowEx(dr("Number_of_Options_Exercised"), "sh_1_Excel")
+                        ws.Range("p" & CStr(i)).Value = catc_excel_rowEx(dr("Exercise_Price"), "Detail1")
+                        ws.Range("q" & CStr(i)).Value = catc_excel_rowEx(dr("Number_of_Shares_Arising_as_a_Result_of_Exercise_of_Options"), "sh_1_Excel")
+                        ws.Range("r" & CStr(i)).Value = catc_excel_rowEx(dr("Folio_Number_in_the_Register_of_Shareholders"), "Detail1")
+                        ws.Range("s" & CStr(i)).Value = catc_excel_rowEx(dr("Lock_In_Period"), "Detail1")
+                        ws.Range("t" & CStr(i)).Value = catc_excel_rowEx(dr("Number_of_Option_Lapsed"), "sh_1_Excel")
+                        ws.Range("u" & CStr(i)).Value = catc_excel_rowEx(dr("Total_Number_of_Options_in_Force"), "sh_1_Excel")
+                        ws.Range("v" & CStr(i)).Value = catc_excel_rowEx(dr("Amount_forfeited"), "Detail1")
+                        ws.Range("x" & CStr(i)).Value = catc_excel_rowEx(dr("Any_variation_in_the_actual_number_of_shares_allotted"), "Detail1")
                         ws.Range("i" & CStr(i)).Value = catc_excel_rowEx(dr("Remarks"), "Detail1")
                         ' The Id goes to column a; BtnDelete_Click and GetDataFromExcel read it
                         ' from there to tell saved rows from new ones.

@@ -101,22 +101,27 @@ Namespace Registers
             dso.Save(saved, True)
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
-        <Fact>
-        Public Sub ChargeExcelLayoutFillsTheWorkbookFromTheSavedRows()
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", BrasatiaException.BrasatiaException.getNewObject()))
-            Dim shipped As String = IO.Path.Combine(Application.StartupPath, "templete.xls")
-            If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "templete.xls"), shipped)
-            Dim frm = Open(New FrmCHGExcel)
-            frm.sendoption(0, 0)
+        ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
+        <Theory>
+        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|'01/04/2026|500000|State Bank")>
+        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|'2026-05-01")>
+        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|'01/05/2026")>
+        Public Sub ExcelLayoutsFillTheWorkbookFromTheSavedRows(ByVal name As String, ByVal sql As String, ByVal cells As String, ByVal expected As String)
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete(sql, BrasatiaException.BrasatiaException.getNewObject()))
+            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls")
+                Dim t = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(f))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
+            CObj(frm).sendoption(0, 0)
             frm.Show()
-            Dim dso As Object = AllControls(frm).First(Function(c) c.GetType().Name = "AxFramerControl")
+            Dim read = Function() String.Join("|", cells.Split(" "c).Select(Function(c) CStr(AllControls(frm).Where(Function(x) x.GetType().Name = "AxFramerControl" AndAlso CObj(x).ActiveDocument IsNot Nothing).Select(Function(x) CObj(x).ActiveDocument.ActiveSheet.Range(c).Value).FirstOrDefault())))
             For i As Integer = 1 To 50
                 Pump()
-                If dso.ActiveDocument IsNot Nothing AndAlso CStr(dso.ActiveDocument.ActiveSheet.Range("B9").Value) <> "" Then Exit For
+                If read() = expected Then Exit For
                 Threading.Thread.Sleep(50)
             Next
-            Dim sheet As Object = dso.ActiveDocument.ActiveSheet
-            Assert.Equal({"CH-7", "'01/04/2026", "500000", "State Bank"}, {"B9", "C9", "G9", "H9"}.Select(Function(c) CStr(sheet.Range(c).Value)).ToArray())
+            Assert.Equal(expected, read())
         End Sub
         <Fact>
         Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
