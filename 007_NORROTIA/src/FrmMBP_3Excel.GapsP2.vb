@@ -1,13 +1,19 @@
 ' Members that FrmMBP_3Excel uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' hides behind names: plain stand-ins holding an empty value (0, "" or False); the register's table is the
+' one the data layer returns (RegisterMBP_3) and gc_RegULSApproved the company worked on.
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class FrmMBP_3Excel
-    Private Const gc_RegULSApproved As String = ""
+    ' The company worked on, whose register is listed.
+    Private ReadOnly Property gc_RegULSApproved As Integer
+        Get
+            Return gCompanyID
+        End Get
+    End Property
     Private Const C_App_Name As String = ""
-    Private Const C_data_table_MBP_3 As String = ""
+    Private Const C_data_table_MBP_3 As String = "RegisterMBP_3"
     Private Const C_empty_Value As Integer = 0
-    Private Const C_date_format As String = ""
+    Private Const C_date_format As String = "dd/MM/yyyy"
     Friend WithEvents gv_MainWindow As New Form
     Private Const c_templates_path As String = ""
     Private Const cu_filedialog_save As String = ""

@@ -316,16 +316,16 @@ Public Class FrmMBP_3Excel
                         ' Dates are stored as numbers. A value above C_empty_Value becomes a date
                         ' string in C_date_format, and any other value leaves the cell blank. Save
                         ' parses these strings back with CDate.
-                        If NumObZero(row.Item("Dated_Detect"), "N") > C_empty_Value Then
-                            DateES_No_Detect = NumObZero(row.Item("Dated_Detect"), "N")
+                        If NumObZero(row.Item("DateResoulation"), "N") > C_empty_Value Then
+                            DateES_No_Detect = NumObZero(row.Item("DateResoulation"), "N")
 
                             objSH.Range("Y" + i.ToString()).Value = NumberToDate(DateES_No_Detect).Date.ToString(C_date_format)
                         Else
                             objSH.Range("Y" + i.ToString()).Value = ""
                         End If
                         Dim DateAssembly_Hold As Decimal
-                        If NumObZero(row.Item("Dated_Acquisition_Hold"), "N") > C_empty_Value Then
-                            DateAssembly_Hold = NumObZero(row.Item("Dated_Acquisition_Hold"), "N")
+                        If NumObZero(row.Item("DateInvestment"), "N") > C_empty_Value Then
+                            DateAssembly_Hold = NumObZero(row.Item("DateInvestment"), "N")
 
                             objSH.Range("dz" + i.ToString()).Value = NumberToDate(DateAssembly_Hold).Date.ToString(C_date_format)
                         Else
@@ -333,34 +333,34 @@ Public Class FrmMBP_3Excel
                         End If
 
 
-                        objSH.Range("N" + i.ToString()).Value = NumObZero(row.Item("Authorized_Person_Name"), "EY")
-                        objSH.Range("eb" + i.ToString()).Value = NumObZero(row.Item("Emp_Address"), "EY")
-                        objSH.Range("ed" + i.ToString()).Value = NumObZero(row.Item("Email_Of_Emp"), "EY")
-                        objSH.Range("SDDSD" + i.ToString()).Value = NumObZero(row.Item("purpose_Of_Acquisition"), "EY")
-                        objSH.Range("eg" + i.ToString()).Value = NumObZero(row.Item("Name_ofES"), "EY")
-                        objSH.Range("DE" + i.ToString()).Value = NumObZero(row.Item("Class_OfES"), "EY")
-                        objSH.Range("ej" + i.ToString()).Value = NumObZero(row.Item("No_ofStock"))
-                        objSH.Range("em" + i.ToString()).Value = NumObZero(row.Item("No_ofCustomer"), "EY")
+                        objSH.Range("N" + i.ToString()).Value = NumObZero(row.Item("NamePerson"), "EY")
+                        objSH.Range("eb" + i.ToString()).Value = NumObZero(row.Item("Address"), "EY")
+                        objSH.Range("ed" + i.ToString()).Value = NumObZero(row.Item("EmailId"), "EY")
+                        objSH.Range("SDDSD" + i.ToString()).Value = NumObZero(row.Item("PurposeInvestment"), "EY")
+                        objSH.Range("eg" + i.ToString()).Value = NumObZero(row.Item("NameCompany"), "EY")
+                        objSH.Range("DE" + i.ToString()).Value = NumObZero(row.Item("ClassSecurity"), "EY")
+                        objSH.Range("ej" + i.ToString()).Value = NumObZero(row.Item("NumberSecurity"))
+                        objSH.Range("em" + i.ToString()).Value = NumObZero(row.Item("ClientIdentification"), "EY")
 
-                        objSH.Range("eO" + i.ToString()).Value = NumObZero(row.Item("PaidUp_Value_Of_Share"), "N")
-                        objSH.Range("EP" + i.ToString()).Value = NumObZero(row.Item("Nominal_Cost"), "N")
-                        objSH.Range("dL" + i.ToString()).Value = NumObZero(row.Item("Cost_Of_Acquisition"), "N")
+                        objSH.Range("eO" + i.ToString()).Value = NumObZero(row.Item("Facevalue"), "N")
+                        objSH.Range("EP" + i.ToString()).Value = NumObZero(row.Item("PaidUpvalue"), "N")
+                        objSH.Range("dL" + i.ToString()).Value = NumObZero(row.Item("costAcusation"), "N")
                         Dim DateDisposal As Decimal
-                        If NumObZero(row.Item("Dated_Disposal"), "N") > C_empty_Value Then
-                            DateDisposal = NumObZero(row.Item("Dated_Disposal"), "N")
+                        If NumObZero(row.Item("DateDisposal"), "N") > C_empty_Value Then
+                            DateDisposal = NumObZero(row.Item("DateDisposal"), "N")
 
                             objSH.Range("ES" + i.ToString()).Value = NumberToDate(DateDisposal).Date.ToString(C_date_format)
                         Else
                             objSH.Range("ES" + i.ToString()).Value = ""
                         End If
-                        objSH.Range("eV" + i.ToString()).Value = NumObZero(row.Item("No_DisposalOfStock"))
-                        objSH.Range("EW" + i.ToString()).Value = NumObZero(row.Item("Selling_Price"), "N")
-                        objSH.Range("EX" + i.ToString()).Value = NumObZero(row.Item("stock_Balance"), "N")
-                        objSH.Range("EY" + i.ToString()).Value = NumObZero(row.Item("Note_RemarksComment"), "EY")
+                        objSH.Range("eV" + i.ToString()).Value = NumObZero(row.Item("NumDisSecurity"))
+                        objSH.Range("EW" + i.ToString()).Value = NumObZero(row.Item("SaleConsidration"), "N")
+                        objSH.Range("EX" + i.ToString()).Value = NumObZero(row.Item("BalanceSecurity"), "N")
+                        objSH.Range("EY" + i.ToString()).Value = NumObZero(row.Item("Remarks"), "EY")
                         ' The record's Id goes to eZ. Save sends it back as Data_MBP_3.Id and
                         ' delete uses it to choose the database records, so this column links each
                         ' row to its record.
-                        objSH.Range("eZ" + i.ToString()).Value = NumObZero(row.Item("AdviceOn_DateOn"))
+                        objSH.Range("eZ" + i.ToString()).Value = NumObZero(row.Item("Id"))
 
                     Catch ex As Exception
 
