@@ -106,10 +106,11 @@ Namespace Registers
         <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|'01/04/2026|500000|State Bank")>
         <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|'2026-05-01")>
         <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|'01/05/2026")>
+        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|'01/05/2026")>
         <InlineData("FrmMBP_3Excel", "INSERT INTO tbl_RegisterMBP_3 (NamePerson, DateResoulation) VALUES ('P Rao', 20260501)", "N15 Y15", "P Rao|01/05/2026")>
         Public Sub ExcelLayoutsFillTheWorkbookFromTheSavedRows(ByVal name As String, ByVal sql As String, ByVal cells As String, ByVal expected As String)
             Assert.True(New W23ACDALC.BaseDALC(1).Delete(sql, BrasatiaException.BrasatiaException.getNewObject()))
-            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls")
+            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*")
                 Dim t = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(f))
                 If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
             Next
