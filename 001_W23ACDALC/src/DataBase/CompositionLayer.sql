@@ -5169,8 +5169,9 @@ CREATE VIEW [pfxinfo] AS SELECT CertInfo.SerialNo AS CinID, CertInfo.Name AS [Co
   '' AS Description, CertData.Id AS FIRMID, CertData.Id AS CERTID, 0 AS VALIDITYHOURS, CertInfo.Id AS CERTENTITYID
   FROM CertData INNER JOIN CertInfo ON CertInfo.CertID = CertData.Id;
 -- The SH-3 register saves into the entity's table Tbl_SHReg3, its list reads the rows as SH_3 under
--- the names below (Month: the issue date the period is chosen by).
-CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Houlde_Name], [Allottee_Name] AS [jmoha], [Status_of_the_Allottee] AS [groupcompanyname], [Date_Passing_Board_Resolustion] AS [MorageTerm], [Date_SpeciaL_Resolustion] AS [MorageTermAfter], [Issue_Date] AS [DateFinal], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [Nom_shre], [Certificate_Number] AS [NoorderH], [Face_Value] AS [FaceV], [Price_of_Share] AS [PriceV], [Amount_Paid_up] AS [AmtUn], [Amount_Received_in_Cash] AS [AmtCash], [Amount_Received_other_than_Cash] AS [OtherCash], [Lock_In_Period] AS [LocPeriod], [Date_of_Expiry_Lock_In_Period] AS [impoExp], [ReMarks] AS [remarkby], [Date_of_Joining] AS [lastpriceentry], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [basicevoution], [Basis_of_Valuation] AS [organization], [Name_of_the_Valuer] AS [Coment], [Issue_Date] AS [Month] FROM [Tbl_SHReg3];
+-- the names below (Month: the issue date the period is chosen by), and its Excel layout reads them under the
+-- entity's names (RefernceEntry ... NameValuer).
+CREATE VIEW [SH_3] AS SELECT [Id] AS [Piad_id], [Refernce_Contract_Entry] AS [Houlde_Name], [Allottee_Name] AS [jmoha], [Status_of_the_Allottee] AS [groupcompanyname], [Date_Passing_Board_Resolustion] AS [MorageTerm], [Date_SpeciaL_Resolustion] AS [MorageTermAfter], [Issue_Date] AS [DateFinal], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [Nom_shre], [Certificate_Number] AS [NoorderH], [Face_Value] AS [FaceV], [Price_of_Share] AS [PriceV], [Amount_Paid_up] AS [AmtUn], [Amount_Received_in_Cash] AS [AmtCash], [Amount_Received_other_than_Cash] AS [OtherCash], [Lock_In_Period] AS [LocPeriod], [Date_of_Expiry_Lock_In_Period] AS [impoExp], [ReMarks] AS [remarkby], [Date_of_Joining] AS [lastpriceentry], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [basicevoution], [Basis_of_Valuation] AS [organization], [Name_of_the_Valuer] AS [Coment], [Issue_Date] AS [Month], [Id], [Refernce_Contract_Entry] AS [RefernceEntry], [Allottee_Name] AS [AlotteName], [Status_of_the_Allottee] AS [StatusAlotte], [Date_Passing_Board_Resolustion] AS [DatePassresoulation], [Date_SpeciaL_Resolustion] AS [DateSpacialReso], [Issue_Date] AS [DateIssue], [Number_of_shares_of_Securities_of_Equity_Held_by_the_Allottee] AS [NumberEquity], [Certificate_Number] AS [CertifictaeNo], [Face_Value] AS [FaceValue], [Price_of_Share] AS [PriceShare], [Amount_Paid_up] AS [AmountPaidUp], [Amount_Received_in_Cash] AS [RecivedCash], [Lock_In_Period] AS [LockPeriod], [Date_of_Expiry_Lock_In_Period] AS [DateOfExpary], [ReMarks] AS [Remarks], [Date_of_Joining] AS [Datejoning], [Fair_Value_of_the_share_at_the_time_of_Joining] AS [FairValue], [Basis_of_Valuation] AS [BasicValution], [Name_of_the_Valuer] AS [NameValuer] FROM [Tbl_SHReg3];
 -- The add-detail holder list reads the ledger folios as vShareLedgerFolioUpdatedTrsName: share class as
 -- flgsex, the holder (applicant) as CardNum and flag1, the folio's id as seelotid; no transmission or
 -- removal reason is recorded for a folio yet.
@@ -5188,3 +5189,32 @@ INSERT INTO [Country_Code_Master] ([id], [Field0], [Field10]) VALUES (180, 'IN',
 -- auditor_id and address_id: the names of the link's AuditorMasterId and AddressID.
 ALTER TABLE [AuditorAddress] ADD COLUMN [auditor_id] INT GENERATED ALWAYS AS ([AuditorMasterId]) VIRTUAL;
 ALTER TABLE [AuditorAddress] ADD COLUMN [address_id] INT GENERATED ALWAYS AS ([AddressID]) VIRTUAL;
+-- Registers (ledger folio): the allotments the ledger folio makes certificates from, the Access saved query
+-- AuthCapLst: each allotment (its id also as ShareAllotmentId) with its holder (ApplicantMasterId, UniqueIdentNo)
+-- and its board meeting's certificate setting: CertificType 1 (one certificate of all the shares) or 2
+-- (certificates of SharePerCertific shares, NoofCertific of them, RemainingShare in a last one).
+CREATE VIEW [AuthCapLst] AS SELECT a.*, a.[Id] AS [ShareAllotmentId], IFNULL(m.[ApplicantMasterId], 0) AS [ApplicantMasterId], p.[UniqueIdentNo],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 1 ELSE 2 END AS [CertificType],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN CAST(a.[ShareAllotted] AS INTEGER) ELSE s.[SBMeet_NoofSharePerCertif] END AS [SharePerCertific],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 1 ELSE CAST(a.[ShareAllotted] AS INTEGER) / s.[SBMeet_NoofSharePerCertif] END AS [NoofCertific],
+  CASE WHEN IFNULL(s.[SBMeet_CIsSingleMultpl], 0) = 1 OR IFNULL(s.[SBMeet_NoofSharePerCertif], 0) <= 0 THEN 0 ELSE CAST(a.[ShareAllotted] AS INTEGER) % s.[SBMeet_NoofSharePerCertif] END AS [RemainingShare]
+  FROM [Share_Allotment] a LEFT JOIN [SBMeet] s ON s.[Id] = a.[ShareBoardMeetingId] LEFT JOIN [ShareApplicationMaster] m ON m.[Id] = a.[ShareAppMasterId] LEFT JOIN [ApplicantMaster] p ON p.[Id] = m.[ApplicantMasterId]
+  WHERE a.[Delflag] = 0;
+-- The ledger folio's list (GetDataListsplist): each certificate with its holder's unique number, its distinctive
+-- numbers as one text, whether it was transferred (none yet) and the nominal value per share of its class.
+CREATE VIEW [vShareLedgerFolioUpdatedsplist] AS SELECT f.*, p.[UniqueIdentNo], IFNULL(f.[DistinctiveNoFrom], '') || ' - ' || IFNULL(f.[DistinctiveNoTo], '') AS [DistinctiveNo],
+  0 AS [IsTransfer], IFNULL(c.[Nomvaluepershr], 0) AS [AmtPerShare], NULL AS [SHARESAHFADD]
+  FROM [ShareLedgerFolio] f LEFT JOIN [ApplicantMaster] p ON p.[Id] = f.[ApplicantMasterId] LEFT JOIN [AuthCapitalMaster] c ON c.[Id] = f.[AuthcapialMasterId] WHERE f.[Delflag] = 0;
+-- The holder's alternate address the list joins (no screen records one yet).
+ALTER TABLE [Address] ADD COLUMN [AlternateAddressLine1] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AlternateAddressLine2] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AtlernateAddressLine3] TEXT COLLATE NOCASE;
+ALTER TABLE [Address] ADD COLUMN [AlternateCountry] INT DEFAULT 0;
+-- The ledger's largest certificate, folio and distinctive numbers are read per class as ShareAuthCapitalId,
+-- the distinctive number as Distinctive, the certificate number as CertificF: a new folio row keeps its
+-- class (AuthcapialMasterId), its last distinctive number (DistinctiveNoTo) and its certificate there too.
+ALTER TABLE [ShareLedgerFolio] ADD COLUMN [Distinctive] TEXT COLLATE NOCASE;
+ALTER TABLE [ShareLedgerFolio] ADD COLUMN [CertificF] TEXT COLLATE NOCASE;
+CREATE TRIGGER [ShareLedgerFolio_ShareAuthCapitalId] AFTER INSERT ON [ShareLedgerFolio] BEGIN
+  UPDATE [ShareLedgerFolio] SET [ShareAuthCapitalId] = NEW.[AuthcapialMasterId], [Distinctive] = NEW.[DistinctiveNoTo], [CertificF] = NEW.[CertificNo] WHERE [Id] = NEW.[Id];
+END;

@@ -144,6 +144,33 @@ Namespace Registers
         End Sub
 
         <Fact>
+        Public Sub AllotmentListsTheClasssApplicationsSavesTheTickedOnesAndShowsThemAsAllotted()
+            SaveShareClass("Equity A")
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicationNo, FirstApplicantName, Categoryofshares, ShareApplied) VALUES ('A-1', 'R Sharma', 1, '100')", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = Open(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Member(Of WebCombo)(frm, "__n4d7b3ef7300acf70c892d832").SelectedIndex = 0
+            Dim applicants = Member(Of DataGridView)(frm, "__necabcf9456f655b8133caeb0")
+            Assert.True(applicants.Visible AndAlso applicants.Parent IsNot frm)
+            Assert.Equal("R Sharma", CStr(applicants.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value))
+            applicants.Rows(0).Cells(0).Value = True
+            Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = "BM-1"
+            Member(Of DateTimePicker)(frm, "__nef6cbd2161eaea7943ce8693").Checked = True
+            Member(Of DateTimePicker)(frm, "__nf299791cddd3d6664f667084").Checked = True
+            Member(Of WebTextBox)(frm, "__nf9535535516e208e35e9c0e7").Text = "100"
+            Member(Of WebTextBox)(frm, "__n1f18d650d205d71d934c3646").Text = "100"
+            Member(Of Button)(frm, "btnsave").PerformClick()
+            Pump()
+            Assert.Equal("BM-1", CStr(Rows("SELECT BoardMeetingNumber FROM SBMeet").Rows(0)(0)))
+            Assert.Equal(100.0, CDbl(Rows("SELECT ShareAllotted FROM Share_Allotment WHERE ShareAppMasterId = 1").Rows(0)(0)))
+            Assert.Equal(0, applicants.Rows.Count)
+            Dim allotted = Member(Of DataGridView)(frm, "__ndffc5883aeb580c84ea339b2").Rows.Cast(Of DataGridViewRow).Single()
+            Assert.Equal({"R Sharma", "100"}, {CStr(allotted.Cells(2).Value), CStr(allotted.Cells(4).Value)})
+        End Sub
+
+        <Fact>
         Public Sub SharePaymentDetailOpensOnce()
             Dim frm = Open(New frm_SharePaymentDetail)
             Dim count As Integer = frm.Controls.Count
@@ -191,6 +218,35 @@ Namespace Registers
             Next
             combo.SelectedIndex = combo.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) CLng(x) = classId)
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+        End Sub
+        <Fact>
+        Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
+            SaveShareClass("Equity A")
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim db As New W23ACDALC.BaseDALC(1)
+            Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied) VALUES (1, 'A-1', 1, '100')", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '1', '1')", ex))
+            Dim bll As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
+            bll.DataShareBoardMeeting.AuthcapialMasterId = 1
+            bll.AddShareBoardMeeting_AsParent()
+            bll.DataShareAllotment.AuthcapialMasterId = 1
+            bll.DataShareAllotment.ShareAppMasterId = 1
+            bll.DataShareAllotment.ShareAllotted = 100
+            bll.DataShareAllotment.DateofAllotment = 20260501
+            bll.AddShareAllotment_AsChild()
+            bll.AddShareBoardMeeting_MBP1()
+            Assert.True(bll.Insert(ex, 1))
+            For pass As Integer = 1 To 2
+                Dim frm = Open(New frm_LedgerFolio)
+                frm.Sendoption("Update", 0)
+                frm.Show()
+                Member(Of WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
+                Pump()
+                Dim row = Member(Of DataGridView)(frm, "grd_LedgerFolio").Rows.Cast(Of DataGridViewRow).Single()
+                Assert.Equal({"S Menon_U-1", "F001", "100", "1", "1 - 100"}, {1, 3, 4, 5, 6}.Select(Function(i) CStr(row.Cells(i).Value)).ToArray())
+            Next
+            Assert.Equal(1, Rows("SELECT * FROM ShareLedgerFolio").Rows.Count)
         End Sub
         <Fact>
         Public Sub LedgerFolioListsTheShareClasses()

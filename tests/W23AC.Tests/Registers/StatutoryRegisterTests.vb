@@ -101,6 +101,30 @@ Namespace Registers
             dso.Save(saved, True)
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
+        ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
+        <Theory>
+        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|'01/04/2026|500000|State Bank")>
+        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|'2026-05-01")>
+        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|'01/05/2026")>
+        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|'01/05/2026")>
+        <InlineData("FrmMBP_3Excel", "INSERT INTO tbl_RegisterMBP_3 (NamePerson, DateResoulation) VALUES ('P Rao', 20260501)", "N15 Y15", "P Rao|01/05/2026")>
+        Public Sub ExcelLayoutsFillTheWorkbookFromTheSavedRows(ByVal name As String, ByVal sql As String, ByVal cells As String, ByVal expected As String)
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete(sql, BrasatiaException.BrasatiaException.getNewObject()))
+            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*")
+                Dim t = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(f))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
+            CObj(frm).sendoption(0, 0)
+            frm.Show()
+            Dim read = Function() String.Join("|", cells.Split(" "c).Select(Function(c) CStr(AllControls(frm).Where(Function(x) x.GetType().Name = "AxFramerControl" AndAlso CObj(x).ActiveDocument IsNot Nothing).Select(Function(x) CObj(x).ActiveDocument.ActiveSheet.Range(c).Value).FirstOrDefault())))
+            For i As Integer = 1 To 50
+                Pump()
+                If read() = expected Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal(expected, read())
+        End Sub
         <Fact>
         Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
             Dim frm = Open(New RegisterMBP_4)
@@ -130,6 +154,30 @@ Namespace Registers
             Member(Of Button)(frm, "btnSave").PerformClick()
             Pump()
             Assert.Equal(1, Rows("SELECT * FROM tbl_RegisterMBP_4").Rows.Count)
+        End Sub
+        <Fact>
+        Public Sub ContractsRegistersSecondGridSavesItsRowsAndListsThemAgain()
+            Dim frm = Open(New RegisterMBP_4)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i = 1 To 10
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
+            Dim grid = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            Dim row = grid.Rows(grid.Rows.Add())
+            row.Cells(1).Value = "Orion Ltd"
+            row.Cells(2).Value = "K Iyer"
+            row.Cells(4).Value = New Date(2026, 6, 1)
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_42")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20260601L, CLng(saved.Rows(0)("dateofInterst")))
+            Assert.Equal({"Orion Ltd", "K Iyer"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
+            Assert.Equal(New Date(2026, 6, 1), CDate(grid.Rows(0).Cells(4).Value))
         End Sub
         <Fact>
         Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
