@@ -598,10 +598,10 @@ Public Class SharecapitalDetail_Dalc : Implements IDisposable
             If webex.Message = clsConstantField.gC_DataSave Then
                 Dim a As Boolean
                 a = cn.Commit()
+                retval = True
             Else
                 Dim b As Boolean
                 b = cn.RollBack()
-                retval = True
             End If
             Dim c As Boolean
             c = cn.Close()

@@ -644,11 +644,15 @@ Partial Public Class MdiMain
     End Sub
 
     ''' <summary>
-    ''' Does nothing when gFinWiseNo is non-zero. When it is zero and the user confirms, the
-    ''' format-selection dialog opens modally with csGenerateXml.
+    ''' With a non-zero gFinWiseNo (year-wise) the format-selection dialog opens modally with
+    ''' csGenerateXml at once; when it is zero, only after the user confirms.
     ''' </summary>
     Private Sub GenerateXBRLDocumentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateXBRLDocumentToolStripMenuItem.Click
         If gFinWiseNo <> 0 Then
+            ' Year-wise: the details are kept under the year chosen at the start, so nothing is asked.
+            Dim frmYearWise As New frm_selectFormat
+            frmYearWise.SendOption(csGenerateXml)
+            frmYearWise.ShowDialog()
         Else
             Dim response As DialogResult
             response = MessageBox.Show("Do you want to delete or modify Financial Details ?", "", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
@@ -724,11 +728,12 @@ Partial Public Class MdiMain
     End Sub
 
     ''' <summary>
-    ''' Opens only when gFinWiseNo is zero and the user presses OK. Otherwise it does nothing, and
-    ''' the window is created again only after it has been closed and disposed.
+    ''' Year-wise (gFinWiseNo non-zero) opens the screen as the other menu does (frm_DetailedProfitLoss);
+    ''' zero opens it after the user presses OK. The window is created again only after it has been closed.
     ''' </summary>
     Private Sub DetailedProfitAndLossToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailedProfitAndLossToolStripMenuItem.Click
         If gFinWiseNo <> 0 Then
+            frm_DetailedProfitLoss()
         Else
             Dim response As DialogResult
             response = MessageBox.Show("Do you want to delete or modify Financial Details ?", "", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)

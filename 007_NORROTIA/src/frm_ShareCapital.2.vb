@@ -15,10 +15,10 @@ Partial Public Class frm_ShareCapital
 
     ''' <summary>
     ''' Loads a company's share capital figures for one report type and financial year, and shows
-    ''' them in ten rows of three amount boxes plus a total. sendoption must run first, because it
+    ''' them in the save's ten rows of three amount boxes plus the other reserves. sendoption must run first, because it
     ''' stores the company code and form type that the load reads. The Show button then opens a wait
     ''' window and runs the load on the UI thread. The load fills each row through FillRow, keyed by
-    ''' that row label's Tag, and then fills the total through FillTotal.
+    ''' that row label's Tag, and then fills the other reserves through FillTotal.
     ''' </summary>
     Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
     Friend WithEvents lblRow10 As System.Windows.Forms.Label
@@ -100,6 +100,9 @@ Partial Public Class frm_ShareCapital
         ' seen until sendoption runs again.
         companyCode = Brasatia.Web.WebUtil23AC.GetCompanyCode()
         formType = FrmType
+        ' The save writes the rows under the same form type and year that the load reads.
+        m_FormType = FrmType
+        m_YA = Brasatia.Web.WebUtil23AC.FinancialYear
         Me.lblHeader.Text = FrmLable '//// header for the form 
     End Sub
 
@@ -132,6 +135,7 @@ Partial Public Class frm_ShareCapital
         ' The financial year comes from the shared utility at load time, not from sendoption.
         dsShareCapital = shareCapitalBll.GetData(Brasatia.Web.WebUtil23AC.FinancialYear, formType, companyCode)
         shareCapitalBll = Nothing
+        m_DataSet = dsShareCapital
 
 
         If Not dsShareCapital Is Nothing Then
@@ -143,25 +147,25 @@ Partial Public Class frm_ShareCapital
                 ' Otherwise the boxes keep their earlier values.
                 If dsShareCapital.Tables(Brasatia.Web.WebUtil23AC.sjpb).Rows.Count > Brasatia.Web.WebUtil23AC.sjqm Then
                     ' Every row label must carry a Tag, because Tag.ToString throws on Nothing.
-                    Me.FillRow(Me.lblRow1.Tag.ToString, Me.txtRow1Col1, Me.txtRow1Col2, Me.txtRow1Col3)
-                    Me.FillRow(Me.lblRow2.Tag.ToString, Me.txtRow2Col1, Me.txtRow2Col2, Me.txtRow2Col3)
-                    Me.FillRow(Me.lblRow3.Tag.ToString, Me.txtRow3Col1, Me.txtRow3Col2, Me.txtRow3Col3)
+                    Me.FillRow(Me.m_lblORDINARY.Tag.ToString, Me.m_equsharesORDINARYTextBox, Me.m_prefsharesORDINARYTextBox, Me.m_totalamtORDINARYTextBox)
+                    Me.FillRow(Me.m_lblORDINARYTREASURY.Tag.ToString, Me.m_equsharesORDINARYTREASURY_TextBox, Me.m_prefsharesORDINARYTREASURY_TextBox, Me.m_totalamtORDINARYTREASURY_TextBox)
+                    Me.FillRow(Me.m_lblPREFERENCE.Tag.ToString, Me.m_equsharesPREFERENCETextBox, Me.m_prefsharesPREFERENCETextBox, Me.m_totalamtPREFERENCETextBox)
                     '23october2012
-                    Me.FillRow(Me.lblRow4.Tag.ToString, Me.txtRow4Col1, Me.txtRow4Col2, Me.txtRow4Col3)
-                    Me.FillRow(Me.lblRow5.Tag.ToString, Me.txtRow5Col1, Me.txtRow5Col2, Me.txtRow5Col3)
-                    Me.FillRow(Me.lblRow6.Tag.ToString, Me.txtRow6Col1, Me.txtRow6Col2, Me.txtRow6Col3)
+                    Me.FillRow(Me.m_lblPREFERENCETREASURY.Tag.ToString, Me.m_equsharesPREFERENCETREASURY_TextBox, Me.m_prefsharesPREFERENCETREASURY_TextBox, Me.m_totalamtPREFERENCETREASURY_TextBox)
+                    Me.FillRow(Me.m_lblSHARESUBSCRIPTION.Tag.ToString, Me.m_equsharesSHARESUBSCRIPTION_textbox, Me.m_prefsharesSHARESUBSCRIPTION_TextBox, Me.m_totalamtSHARESUBSCRIPTION_TextBox)
+                    Me.FillRow(Me.m_lblPremium.Tag.ToString, Me.m_equsharesPremiumTextBox, Me.m_prefsharesPremiumTextBox, Me.m_totalamtPremiumTextBox)
 
                     '//// end
-                    Me.FillRow(Me.lblRow7.Tag.ToString, Me.txtRow7Col1, Me.txtRow7Col2, Me.txtRow7Col3)
+                    Me.FillRow(Me.m_lblShareRedemptionReserve.Tag.ToString, Me.m_equsharesShareRedemptionReserveTextBox, Me.m_prefsharesShareRedemptionReserveTextBox, Me.m_totalamtShareRedemptionReserveTextBox)
 
-                    Me.FillRow(Me.lblRow8.Tag.ToString, Me.txtRow8Col1, Me.txtRow8Col2, Me.txtRow8Col3)
-                    Me.FillRow(Me.lblRow9.Tag.ToString, Me.txtRow9Col1, Me.txtRow9Col2, Me.txtRow9Col3)
-                    Me.FillRow(Me.lblRow10.Tag.ToString, Me.txtRow10Col1, Me.txtRow10Col2, Me.txtRow10Col3)
+                    Me.FillRow(Me.m_lblCapitalReserveforAmalgamation.Tag.ToString, Me.m_equsharesCapitalReserveforAmalgamationTextBox, Me.m_prefsharesCapitalReserveforAmalgamationTextBox, Me.m_totalamtCapitalReserveforAmalgamationTextBox)
+                    Me.FillRow(Me.m_lblReserveforTreasuryHeldasTreasuryShares.Tag.ToString, Me.m_equsharesReserveforTreasuryHeldasTreasurySharesTextBox, Me.m_prefsharesReserveforTreasuryHeldasTreasurySharesTextBox, Me.m_totalamtReserveforTreasuryHeldasTreasurySharesTextBox)
+                    Me.FillRow(Me.m_lblTotal.Tag.ToString, Me.m_equsharesTotalTextBox, Me.m_prefsharesTotalTextBox, Me.m_totalamtTotalTextBox)
                 End If
             End If
             ' This runs whenever a dataset came back, even if the table was missing or the row
             ' check failed.
-            Me.FillTotal(Me.lblTotal.Tag.ToString, Me.txtTotal)
+            Me.FillTotal(Me.m_lblOTHERRESERVES.Tag.ToString, Me.m_OTHERRESERVESTextBox)
         End If
         ' Clearing the dataset makes every click fetch fresh data.
         dsShareCapital = Nothing

@@ -150,6 +150,8 @@ Partial Public Class frm_ShareCapital
             If m_frmParam_BAL.Insert(m_Exception, DB_TransactionBegin) = True Then
                 ' The description step runs only after both inserts return True.
                 m_Insert_ShareCapital_Description()
+                ' The saved rows' ids go back into the boxes, so the next save updates them.
+                LoadShareCapital()
                 ' Every branch closes the wait form before it shows its message box.
                 m_frmwait.Close()
                 System.Windows.Forms.Application.DoEvents()

@@ -5,17 +5,23 @@
 Partial Public Class frm_ShareCapital
     Private formType As Object
     Private Const AmtStyle As String = ""
-    Private Const DB_TransactionBegin As String = ""
+    ' Passed where Insert takes the company id: the company worked on.
+    Private ReadOnly Property DB_TransactionBegin As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const W6590 As String = ""
     Private Const m_msg As String = ""
     Private Const VSS16 As Integer = 0
     Private Const VS0 As Integer = 0
     Private Const VSS1 As String = ""
     Private Const VS44 As Integer = 0
-    Private Const VSS3 As String = ""
-    Private Const VSS19 As Integer = 0
-    Private Const VSS20 As Integer = 0
-    Private Const VSS21 As Integer = 0
+    ' The table and the amount columns the rows are read from (SharecapitalDetail_Dalc.GetData).
+    Private Const VSS3 As String = "ShareCapitaldetail"
+    Private Const VSS19 As String = "equshares"
+    Private Const VSS20 As String = "prefshares"
+    Private Const VSS21 As String = "totalamt"
     Private Const AubNo As Integer = 0
     Private Const VillaNo As Integer = 0
     Private Const LanguageID As String = ""

@@ -5,7 +5,7 @@ Partial Class frm_ShareCapital
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.KeyDown, __n4a64a107f0cb32536e5bce6c.Click, __nddc33e37775dda87f02e504e.DoWork
+    Private Sub InitializeComponent()
         Me.__n4bf5122f344554c53bde2ebb = New UIComponents.GradientPanel
         Me.__n34d9ef9208d1b26bc3c7c614 = New System.Windows.Forms.Button
         Me.__n4a095b18e3bbcbddb68389e0 = New WebControl.WebTextBox
@@ -1683,9 +1683,8 @@ Partial Class frm_ShareCapital
         Me.__n4bf5122f344554c53bde2ebb.PerformLayout()
         Me.__ndbc1b4c900ffe48d575b5da5.ResumeLayout(False)
         Me.__ndbc1b4c900ffe48d575b5da5.PerformLayout()
-        Me.m_OK_Button = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.m_OK_Button)
-        Me.m_BackgroundWorker = New System.ComponentModel.BackgroundWorker()
+        Me.m_OK_Button = Me.__n4a64a107f0cb32536e5bce6c
+        Me.m_BackgroundWorker = Me.__nddc33e37775dda87f02e504e
         Me.m_Cancel_Button = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.m_Cancel_Button)
         Me.m_equsharesORDINARYTextBox = New WebControl.WebTextBox()
@@ -2069,6 +2068,7 @@ Partial Class frm_ShareCapital
         Me.Controls.Add(Me.txtLine8Total)
         Me.txtLine9Total = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtLine9Total)
+        JoinDesignerRows()
         Me.ResumeLayout(False)
 
     End Sub

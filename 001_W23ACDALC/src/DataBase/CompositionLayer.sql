@@ -3399,8 +3399,11 @@ CREATE TABLE [ShareCapitalDetail] (
   [frmtype] TEXT COLLATE NOCASE,
   [Fyearid] INT DEFAULT 0,
   [IncrDecr] TEXT COLLATE NOCASE,
-  [formtype] TEXT COLLATE NOCASE,
-  [Fylastyr] INT DEFAULT 0
+  -- the reader's names for what the save writes (year, form type, tag, row id)
+  [formtype] TEXT COLLATE NOCASE GENERATED ALWAYS AS ([frmtype]),
+  [Fylastyr] INT GENERATED ALWAYS AS ([Fyear]),
+  [Tag_Name] TEXT COLLATE NOCASE GENERATED ALWAYS AS ([TagName]),
+  [Fact_ID] INT GENERATED ALWAYS AS ([ID])
 );
 
 CREATE TABLE [ShareCaptlList_ShareAllotment] (

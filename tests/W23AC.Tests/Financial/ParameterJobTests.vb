@@ -1,0 +1,120 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace Financial
+    ''' <summary>
+    ''' The parameter and capital screens of the financial data jobs (JOBS.md section C), each created
+    ''' and given its options as its launcher does, for a saved company and a chosen year; message
+    ''' boxes are closed by a timer. Needs a display (build.sh runs the tests under Xvfb).
+    ''' </summary>
+    Public Class ParameterJobTests
+        Implements IDisposable
+
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 200}
+        Private ReadOnly m_UnderTest As New List(Of Form)
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "ParameterJobTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            SavedCompany.Save()
+            CLSCompny.c_CompId = 1
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            For Each f In m_UnderTest
+                If Not f.IsDisposed Then f.Dispose()
+            Next
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        ' Closes every open form that is not under test (message boxes, wait windows).
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If m_UnderTest.Contains(f) OrElse TypeOf f Is frm_wait OrElse Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For
+                If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
+            Next
+        End Sub
+
+        Private Function Open(Of T As Form)(ByVal frm As T) As T
+            m_UnderTest.Add(frm)
+            frm.Show()
+            Settle(1500)
+            Return frm
+        End Function
+
+        Private Shared Sub Settle(ByVal ms As Integer)
+            Dim until = Date.Now.AddMilliseconds(ms)
+            While Date.Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            End While
+        End Sub
+
+        ' Clicks a button as the user does.
+        Private Shared Sub Press(ByVal button As Button)
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
+            Settle(800)
+        End Sub
+
+        ' A control by its field (designers here do not name all their controls).
+        Private Shared Function Member(Of T)(ByVal form As Form, ByVal name As String) As T
+            Const any = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            Dim p = form.GetType().GetProperty(name, any)
+            If p IsNot Nothing Then Return CType(p.GetValue(form), T)
+            Return CType(If(form.GetType().GetField(name, any), form.GetType().GetField("_" & name, any)).GetValue(form), T)
+        End Function
+
+        ' The rows a query gives, read through the data layer's own connection class.
+        Private Shared Function Rows(ByVal sql As String) As DataRowCollection
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", "", "ParameterJobTests")
+            Dim con As Object = New ConClass("ParameterJobTests")
+            con.Open()
+            Dim cmd As Object = Activator.CreateInstance(GetType(ConClass).Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+            Dim ds As DataSet = con.GetDataSet(cmd, New ArrayList From {sql}, New ArrayList From {"T"})
+            con.Close()
+            Return ds.Tables("T").Rows
+        End Function
+
+        <Fact>
+        Public Sub ShareCapitalSavesTheRowsTheUserFillsOnceAndShowsThemAgain()
+            ' M5:669 passes csGenerateXml and "AOC-4".
+            Dim frm As New frm_ShareCapital
+            frm.sendoption("AOC-4", "AOC-4")
+            Open(frm)
+            Dim equity = Member(Of TextBox)(frm, "m_equsharesORDINARYTextBox")
+            Assert.True(equity.Parent.Visible AndAlso equity.Parent IsNot frm)
+            equity.Text = "100"
+            Member(Of TextBox)(frm, "m_prefsharesORDINARYTextBox").Text = "50"
+            Dim boxes = frm.Controls.Find("txt_dtl_refno", True).Length
+            Press(Member(Of Button)(frm, "m_OK_Button"))
+            Assert.Equal(boxes, frm.Controls.Find("txt_dtl_refno", True).Length)
+            Press(Member(Of Button)(frm, "m_OK_Button"))
+            Dim saved = Rows("SELECT * FROM ShareCapitalDetail WHERE Fyear = 2023 AND frmtype = 'AOC-4'")
+            Assert.Equal(10, saved.Count)
+            Assert.Equal(150.0, CDbl(saved(0)("totalamt")))
+
+            Dim again As New frm_ShareCapital
+            again.sendoption("AOC-4", "AOC-4")
+            Open(again)
+            Assert.Equal("100", Member(Of TextBox)(again, "m_equsharesORDINARYTextBox").Text)
+            Assert.Equal("150", Member(Of TextBox)(again, "m_totalamtORDINARYTextBox").Text)
+            Member(Of TextBox)(again, "m_equsharesORDINARYTextBox").Text = "200"
+            Press(Member(Of Button)(again, "m_OK_Button"))
+            saved = Rows("SELECT * FROM ShareCapitalDetail WHERE Fyear = 2023 AND frmtype = 'AOC-4'")
+            Assert.Equal(10, saved.Count)
+            Assert.Equal(250.0, CDbl(saved(0)("totalamt")))
+        End Sub
+    End Class
+End Namespace
