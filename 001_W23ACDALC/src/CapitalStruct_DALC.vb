@@ -126,9 +126,9 @@ Public Class CapitalStruct_DALC
         Try
             If Con.Open() Then
                 Cmd = New System.Data.OleDb.OleDbCommand
-                ' Single quotes are doubled so the value stays inside its literal, e.g. FYear 2
-                ' and type A'B give "OrgId=1 and YearId=2 and FrmType='A''B'".
-                StrWhereClause.Add("OrgId=1 and YearId=" & FYear & " and FrmType='" & Replace(_frmtype, "'", "''") & "'")
+                ' The rows of the year and form type the save writes (Fyear, FrmType); single quotes
+                ' are doubled so the value stays inside its literal.
+                StrWhereClause.Add("Where Fyear=" & FYear & " and FrmType='" & Replace(_frmtype, "'", "''") & "'")
                 orderBy.Add(DatabaseSetup.DBCapitalStru)
                 StrWhereClause.Add("Id")
                 orderBy.Add("Id")

@@ -29,6 +29,8 @@ Partial Public Class frm_CapitalStructure
         If ValidationCheck() Then
             bllObj = New CapitalStructure_BLL()
             wex = BrasatiaException.BrasatiaException.getNewObject()
+            ofrm_wait = New frm_wait
+            ofrm_wait.Show()
 
             ' Each grid row from 2 to 21 links its E-column control to an odd-numbered text member
             ' and its G-column control to the next even one. Row n maps to members 2n-3 and 2n-2,

@@ -803,6 +803,7 @@ Partial Class frm_CapitalStructure
         Me.Controls.Add(Me.__nae73cbf5ed35a09a919057d9)
         Me.__na7f9045547466ec8dd4ae6db = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__na7f9045547466ec8dd4ae6db)
+        PlaceSaveRows()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txt_EntName As WebControl.WebTextBox

@@ -116,5 +116,33 @@ Namespace Financial
             Assert.Equal(10, saved.Count)
             Assert.Equal(250.0, CDbl(saved(0)("totalamt")))
         End Sub
+
+        <Fact>
+        Public Sub CapitalStructureSavesTheCellsTheUserFillsOnceAndShowsThemAgain()
+            ' M6:257 passes "CAPITAL".
+            Dim frm As New frm_CapitalStructure
+            frm.SendOption("CAPITAL")
+            Open(frm)
+            Dim first = Member(Of TextBox)(frm, "UltraTextMember1")
+            Assert.True(first.Visible AndAlso first.Top > 0)
+            first.Text = "900"
+            Member(Of TextBox)(frm, "UltraTextMember4").Text = "900"
+            Press(Member(Of Button)(frm, "bndSave"))
+            Dim saved = Rows("SELECT * FROM CapitalStructure WHERE Fyear = 2023 AND FrmType = 'CAPITAL'")
+            Assert.Equal(40, saved.Count)
+            Assert.Equal(900.0, CDbl(saved.Cast(Of DataRow)().Single(Function(r) CStr(r("ElementName")) = "E2")("Amount")))
+
+            Dim again As New frm_CapitalStructure
+            again.SendOption("CAPITAL")
+            Open(again)
+            Assert.Equal("900", Member(Of TextBox)(again, "UltraTextMember1").Text)
+            Member(Of TextBox)(again, "UltraTextMember9").Text = "0"
+            Press(Member(Of Button)(again, "bndSave"))
+            Assert.Equal(40, Rows("SELECT * FROM CapitalStructure").Count)
+            ' The check keeps its message: the paid-up amount must be the sum of its parts.
+            Member(Of TextBox)(again, "UltraTextMember1").Text = "901"
+            Press(Member(Of Button)(again, "bndSave"))
+            Assert.Equal(900.0, CDbl(Rows("SELECT * FROM CapitalStructure WHERE ElementName = 'E2'")(0)("Amount")))
+        End Sub
     End Class
 End Namespace
