@@ -373,7 +373,7 @@ Partial Public Class frm_FinParameterNew
     Private Sub frm_FinParameterNew_Load()
         Dim x As Integer
         FinancialParameter = New W23ACBLL.FinancialParameter_BLL()
-        wdataset = FinancialParameter.GetData(flagC2, fyear, dy.FS)
+        wdataset = SheetTables(FinancialParameter.GetData(flagC2, fyear, dy.FS))
         FinancialParameter = Nothing
         If Not wdataset Is Nothing Then
             If Not wdataset.Tables("TABLE_FinancialParameters") Is Nothing Then
@@ -428,7 +428,7 @@ Partial Public Class frm_FinParameterNew
     Private Sub setRowspe()
         Dim x As Integer
         FinancialParameter = New W23ACBLL.FinancialParameter_BLL()
-        daa = FinancialParameter.GetData(flagC2, fyear - 1, dy.FS)
+        daa = SheetTables(FinancialParameter.GetData(flagC2, fyear - 1, dy.FS))
         FinancialParameter = Nothing
         If Not daa Is Nothing Then
             If Not daa.Tables("TABLE_FinancialParameters") Is Nothing Then
@@ -464,7 +464,7 @@ Partial Public Class frm_FinParameterNew
             ' The thresholds are then recomputed from the current year's data rather than the
             ' previous year's. Unlike the load, this leaves wdataset set.
             FinancialParameter = New W23ACBLL.FinancialParameter_BLL()
-            wdataset = FinancialParameter.GetData(flagC2, fyear, dy.FS)
+            wdataset = SheetTables(FinancialParameter.GetData(flagC2, fyear, dy.FS))
             FinancialParameter = Nothing
             setvaluetotreceive()
         End If
@@ -556,8 +556,10 @@ Partial Public Class frm_FinParameterNew
     ''' thresholds of 5000 and 12000 sum to 17000, so a value of 17500 raises the warning.
     ''' </summary>
     Private Function checkinput() As Boolean
-        Dim val As Boolean = False
+        Dim val As Boolean = True
         If astr(Me.xls.ActiveSheet.Range(orderFin._Descpite_CE).Value(), "D") > prenetcapbudgetrow + premanpowerrow Then
+            ' Over the limit, the save goes on only when the user answers Yes.
+            val = False
             Dim inserConfirmresult As DialogResult = MessageBox.Show(dy.msg_canh_bao_loi_Manpower, dy.msg_title, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             If inserConfirmresult = DialogResult.Yes Then
                 val = True

@@ -144,5 +144,33 @@ Namespace Financial
             Press(Member(Of Button)(again, "bndSave"))
             Assert.Equal(900.0, CDbl(Rows("SELECT * FROM CapitalStructure WHERE ElementName = 'E2'")(0)("Amount")))
         End Sub
+
+        <Fact>
+        Public Sub ExcelParametersNewSaveOnceAndShowAgain()
+            ' M9:253 passes the telecom sheet option; MS-EXCEL opens frm_FinParameterNew with csGenerateXml.
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim chooser As New frm_selectFormat
+            chooser.SendOption("MasterAttachmentDetailSheetTelecom2021")
+            Open(chooser)
+            Member(Of RadioButton)(chooser, "rb_excel").Checked = True
+            Press(Member(Of Button)(chooser, "btn_OK"))
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinParameterNew)().Single()
+            m_UnderTest.Add(frm)
+            Dim sheet As Object = Member(Of Object)(frm, "xls")
+            Assert.Equal("Item 1", CStr(sheet.ActiveSheet.Range("B5").Value))
+            sheet.ActiveSheet.Range("C5").Value = 1500
+            Press(Member(Of Button)(frm, "btn_save"))
+            Dim count = Rows("SELECT * FROM Financial_Parameters WHERE FlagC2 = 'AOC-4'").Count
+            Assert.True(count > 46)
+            Press(Member(Of Button)(frm, "btn_save"))
+            Assert.Equal(count, Rows("SELECT * FROM Financial_Parameters WHERE FlagC2 = 'AOC-4'").Count)
+            Assert.Equal(1500.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'item_01_C1' AND Fyear = 2023")(0)("Amount")))
+
+            Dim again As New frm_FinParameterNew
+            again.sendoption("AOC-4")
+            Open(again)
+            Assert.Equal("1,500", CStr(Member(Of Object)(again, "xls").ActiveSheet.Range("C5").Value))
+        End Sub
     End Class
 End Namespace
