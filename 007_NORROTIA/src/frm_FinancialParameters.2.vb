@@ -180,7 +180,7 @@ Partial Public Class frm_FinancialParameters
         Dim Amnt As Double
         Dim ID As Integer
 
-        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[XbrlTagName] ='" & XbrlTagName.Trim & "'")
+        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[TagName] ='" & XbrlTagName.Trim & "'")
 
         Amnt = DB_NumericDefaultValue
         ID = DB_IntDefaultValue
@@ -199,7 +199,7 @@ Partial Public Class frm_FinancialParameters
     ''' it leaves the text and Tag untouched.
     ''' </summary>
     Private Sub FillDataSubString(ByVal XbrlTagName As String, ByVal txt As TextBox)
-        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[XbrlTagName] ='" & XbrlTagName.Trim & "'")
+        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[TagName] ='" & XbrlTagName.Trim & "'")
         If dr.Length > pub_zero Then
             txt.Text = NNS(dr(0)(strFlagC1)).Trim()
             txt.Tag = NN(dr(0)(strID), "")
@@ -214,7 +214,7 @@ Partial Public Class frm_FinancialParameters
     Private Sub FillDataSubStringRDB(ByVal XbrlTagName As String, ByVal rdb As RadioButton)
         Dim Amnt As Double
         Dim ID As Integer
-        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[XbrlTagName] ='" & XbrlTagName.Trim & "'")
+        Dim dr() As DataRow = dss.Tables(str_Table2016).Select("[TagName] ='" & XbrlTagName.Trim & "'")
 
         Amnt = DB_NumericDefaultValue
         ID = DB_IntDefaultValue

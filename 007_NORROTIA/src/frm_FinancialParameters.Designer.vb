@@ -645,6 +645,7 @@ Partial Class frm_FinancialParameters
         Me.Controls.Add(Me.rdb_Param42No)
         Me.tab_Parameters = New System.Windows.Forms.TabControl()
         Me.Controls.Add(Me.tab_Parameters)
+        PlaceParameterRows()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txt_WhereConditionCE As WebControl.WebTextBox

@@ -147,6 +147,9 @@ Partial Public Class frm_FinancialParameters
         ' Kept in a class field so that members other than this method can branch on the form type
         ' passed by the caller.
         strFrmtype = Frmtype
+        ' The parameters are saved and read under the form type and the year chosen.
+        ConstFlagC2 = Frmtype
+        FyearCurr = FinYear
     End Sub
     ''' <summary>
     ''' Runs the whole load on the UI thread, so the form cannot respond to input until

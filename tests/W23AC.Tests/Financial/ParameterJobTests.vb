@@ -43,6 +43,8 @@ Namespace Financial
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If m_UnderTest.Contains(f) OrElse TypeOf f Is frm_wait OrElse Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For
+                ' The format chooser a launcher shows modally: its first choice (Normal), then OK.
+                If TypeOf f Is frm_selectFormat Then Member(Of Button)(f, "btn_OK").PerformClick() : Continue For
                 If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
             Next
         End Sub
@@ -171,6 +173,34 @@ Namespace Financial
             again.sendoption("AOC-4")
             Open(again)
             Assert.Equal("1,500", CStr(Member(Of Object)(again, "xls").ActiveSheet.Range("C5").Value))
+        End Sub
+
+        <Fact>
+        Public Sub FinancialParametersNormalSaveOnceAndShowAgainFromTheMainMenu()
+            ' M5:650 opens the chooser with csGenerateXml (year-wise: without asking); Normal opens the screen.
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Member(Of ToolStripMenuItem)(gg_MdiMain, "GenerateXBRLDocumentToolStripMenuItem").PerformClick()
+            Settle(1500)
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinancialParameters)().Single()
+            m_UnderTest.Add(frm)
+            Dim box = Member(Of TextBox)(frm, "txt_Param01")
+            Assert.True(box.Parent Is frm AndAlso box.Top > 0)
+            box.Text = "1200"
+            Press(Member(Of Button)(frm, "Btn_Update"))
+            Press(Member(Of Button)(frm, "Btn_Update"))
+            Dim saved = Rows("SELECT * FROM Financial_Parameters WHERE FlagC2 = 'AOC-4' AND Fyear = 2023")
+            Assert.Equal(48, saved.Count)
+            Assert.Equal(1200.0, CDbl(saved.Cast(Of DataRow)().Single(Function(r) CStr(r("TagName")) = "Param01")("Amount")))
+
+            Dim again As New frm_FinancialParameters
+            again.sendoption("AOC-4")
+            Open(again)
+            Assert.Equal(1200.0, CDbl(Member(Of TextBox)(again, "txt_Param01").Text))
+            ' The balance check keeps its stop: Param45 must match the accounts' balance (0 here).
+            Member(Of TextBox)(again, "txt_Param45").Text = "5"
+            Press(Member(Of Button)(again, "Btn_Update"))
+            Assert.Equal(0.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'Param45'")(0)("Amount")))
         End Sub
     End Class
 End Namespace
