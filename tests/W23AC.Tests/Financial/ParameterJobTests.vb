@@ -202,5 +202,20 @@ Namespace Financial
             Press(Member(Of Button)(again, "Btn_Update"))
             Assert.Equal(0.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'Param45'")(0)("Amount")))
         End Sub
+
+        <Fact>
+        Public Sub DetailedProfitAndLossOpensFromTheMainMenuInYearWiseMode()
+            ' M5:730: year-wise (gFinWiseNo 1) opens the screen as M9:294 does, with csEnabledA.
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Member(Of ToolStripMenuItem)(gg_MdiMain, "DetailedProfitAndLossToolStripMenuItem").PerformClick()
+            Settle(1500)
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_DetailedProfitLoss)().Single()
+            m_UnderTest.Add(frm)
+            Member(Of TextBox)(frm, "txt_forgnXchnGL_currnt_year_a").Text = "2500"
+            Press(Member(Of Button)(frm, "btn_save"))
+            Assert.Equal(17, Rows("SELECT * FROM tbl_forgn_exchange WHERE Fyear = 2023").Count)
+            Assert.True(Rows("SELECT * FROM tbl_forgn_exchange WHERE Curr_period = 2500").Count > 0)
+        End Sub
     End Class
 End Namespace
