@@ -105,10 +105,11 @@ Partial Public Class frm_ShareCapital
     End Sub
 
     ''' <summary>
-    ''' Delegates to m_Save; the handler is attached to the button click, the form's KeyDown and the
-    ''' background worker's DoWork.
+    ''' Delegates to m_Save; the handler is attached to the button click and the background
+    ''' worker's DoWork. Not to the form's KeyDown: with KeyPreview on, every key typed in a box
+    ''' would save (Escape has its own handler).
     ''' </summary>
-    Private Sub m_OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyDown, m_OK_Button.Click, m_BackgroundWorker.DoWork
+    Private Sub m_OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_OK_Button.Click, m_BackgroundWorker.DoWork
         m_Save()
     End Sub
 

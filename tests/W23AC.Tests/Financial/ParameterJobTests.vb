@@ -126,7 +126,7 @@ Namespace Financial
             frm.SendOption("CAPITAL")
             Open(frm)
             Dim first = Member(Of TextBox)(frm, "UltraTextMember1")
-            Assert.True(first.Visible AndAlso first.Top > 0)
+            Assert.True(first.Visible AndAlso first.Top > 0 AndAlso Member(Of Button)(frm, "bndSave").Top > first.Top)
             first.Text = "900"
             Member(Of TextBox)(frm, "UltraTextMember4").Text = "900"
             Press(Member(Of Button)(frm, "bndSave"))
