@@ -772,6 +772,7 @@ Partial Class frm_FinancialParameNew
         Me.rdo_noncontrolinf = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rdo_noncontrolinf)
         Me.ObJc = New System.Windows.Forms.Form()
+        PlaceSavedFields()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents btn_confirm As System.Windows.Forms.Button

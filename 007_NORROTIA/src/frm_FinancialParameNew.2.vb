@@ -292,6 +292,8 @@ Partial Public Class frm_FinancialParameNew
         If financialClass.Insert(wtelException, userid) = True Then
 
             Me.savecomputedfields()
+            ' The saved rows' ids go back into the fields, so the next save updates them.
+            loadfinancialdata()
 
             newWait.Close()
             Application.DoEvents()

@@ -86,10 +86,59 @@ Partial Class frm_FinancialParameNew
     Friend tb_bs39 As New TextBox
     Friend tb_bs40 As New TextBox
     Friend tb_bs41 As New TextBox
-    Friend userid As Object
-    ' Run on the UI thread by bgw_FinancialParameterNew: reads the saved parameters into the form.
+    ' Passed where Insert takes the company id: the company worked on.
+    Friend ReadOnly Property userid As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    ' Run on the UI thread by bgw_FinancialParameterNew: reads the parameters the save wrote for the
+    ' form type and year into the boxes the save reads, with their row ids (the refresh button's
+    ' getdatabarefortransfer brings another year's values over instead).
     Friend Sub loadfinancialdata()
-        getdatabarefortransfer()
+        Dim ds As DataSet = New W23ACBLL.FinancialParameter_BLL().GetData(FlagC2, vlfyear, Ctrl.vCtrlID)
+        If ds Is Nothing OrElse ds.Tables("data") Is Nothing Then Exit Sub
+        For Each field In SavedFields()
+            Dim rows() As DataRow = ds.Tables("data").Select("TagName = '" & CStr(field.Key.Tag) & "'")
+            If rows.Length = 0 Then Continue For
+            field.Value.Tag = rows(0)("ID")
+            If field.Value Is rb_con_issue_biz Then
+                rb_con_issue_biz.Checked = Val(rows(0)("Amount")) = 1 : rb_not_con_issue_biz.Checked = Not rb_con_issue_biz.Checked
+            ElseIf field.Value Is reg23aaa_con_issue_biz Then
+                reg23aaa_con_issue_biz.Text = NullToString(rows(0)("FlagC1"))
+            Else
+                field.Value.Text = CStr(rows(0)("Amount"))
+            End If
+        Next
+    End Sub
+
+    ' The labels and fields the save reads, in its order.
+    Private Function SavedFields() As List(Of KeyValuePair(Of Control, Control))
+        Dim fields As New List(Of KeyValuePair(Of Control, Control))
+        Dim add = Sub(label As Control, box As Control) fields.Add(New KeyValuePair(Of Control, Control)(label, box))
+        For n As Integer = 1 To 45
+            Dim name As String = "bs" & n.ToString("00")
+            add(CType(Me.GetType().GetProperty("lbl_" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control), CType(Me.GetType().GetField("tb_" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control))
+        Next
+        add(lbl_con_issue_biz_remarks, reg23aaa_con_issue_biz) : add(lbl_con_issue_biz, rb_con_issue_biz)
+        add(lbl_totalassets, ptotalassets_End) : add(lbl_totalliabilities, ptotalliabilities_End) : add(lbl_orig_sum_liabilities, p_orig_sum_liabilities_End)
+        Return fields
+    End Function
+
+    ' One set of controls for the user, the save and the load: each label the save reads carries its
+    ' tag (its own name: bs01 ...), shown beside the field the user fills, two a row; OK goes below.
+    Private Sub PlaceSavedFields()
+        Dim i As Integer = 0
+        For Each field In SavedFields()
+            field.Key.Tag = If(field.Key Is lbl_con_issue_biz_remarks, "con_issue_biz_remarks", If(field.Key Is lbl_con_issue_biz, "con_issue_biz", If(field.Key Is lbl_totalassets, "totalassets", If(field.Key Is lbl_totalliabilities, "totalliabilities", If(field.Key Is lbl_orig_sum_liabilities, "orig_sum_liabilities", "bs" & (i + 1).ToString("00"))))))
+            field.Key.Text = CStr(field.Key.Tag)
+            field.Key.SetBounds(If(i Mod 2 = 0, 10, 420), 40 + (i \ 2) * 24, 150, 20) : field.Value.SetBounds(field.Key.Left + 155, field.Key.Top, 220, 20)
+            Controls.Add(field.Value) : field.Key.BringToFront() : field.Value.BringToFront()
+            i += 1
+        Next
+        rb_con_issue_biz.Text = "Yes" : rb_con_issue_biz.Width = 60
+        rb_not_con_issue_biz.Text = "No" : rb_not_con_issue_biz.SetBounds(rb_con_issue_biz.Right + 10, rb_con_issue_biz.Top, 60, 20) : rb_not_con_issue_biz.BringToFront()
+        ok_button.SetBounds(10, 40 + 26 * 24, 90, 26) : ok_button.Text = "OK" : ok_button.BringToFront()
     End Sub
     ' Adds the remarks of one question (trimmed text, as FlagC1) to the parameters being saved.
     Friend Sub getremarksafterok(ByVal vlTag As String, ByVal ctl As Control)

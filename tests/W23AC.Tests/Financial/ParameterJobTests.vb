@@ -176,6 +176,37 @@ Namespace Financial
         End Sub
 
         <Fact>
+        Public Sub FinancialParametersNewSaveOnceAndShowAgain()
+            ' M9:253 passes the telecom sheet option; Normal opens frm_FinancialParameNew with csGenerateXml.
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim chooser As New frm_selectFormat
+            chooser.SendOption("MasterAttachmentDetailSheetTelecom2021")
+            Open(chooser)
+            Press(Member(Of Button)(chooser, "btn_OK"))
+            Settle(1000)
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinancialParameNew)().Single()
+            m_UnderTest.Add(frm)
+            Dim box = Member(Of TextBox)(frm, "tb_bs01")
+            Assert.True(box.Parent Is frm AndAlso box.Top > 0)
+            box.Text = "700"
+            Press(Member(Of Button)(frm, "ok_button"))
+            Press(Member(Of Button)(frm, "ok_button"))
+            Dim saved = Rows("SELECT * FROM Financial_Parameters WHERE FlagC2 = 'AOC-4' AND Fyear = 2023")
+            Assert.Equal(50, saved.Count)
+            Assert.Equal(700.0, CDbl(saved.Cast(Of DataRow)().Single(Function(r) CStr(r("TagName")) = "bs01")("Amount")))
+
+            Dim again As New frm_FinancialParameNew
+            again.sendoption("AOC-4")
+            Open(again)
+            Assert.Equal(700.0, CDbl(Member(Of TextBox)(again, "tb_bs01").Text))
+            ' The balance check keeps its message: total assets must match the totals (0 here).
+            Member(Of TextBox)(again, "ptotalassets_End").Text = "5"
+            Press(Member(Of Button)(again, "ok_button"))
+            Assert.Equal(0.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'totalassets'")(0)("Amount")))
+        End Sub
+
+        <Fact>
         Public Sub FinancialParametersNormalSaveOnceAndShowAgainFromTheMainMenu()
             ' M5:650 opens the chooser with csGenerateXml (year-wise: without asking); Normal opens the screen.
             gg_MdiMain = New MdiMain
