@@ -463,6 +463,32 @@ Public Class FormADT_1_DALC
     End Function
 
     ''' <summary>
+    ''' The tables the ADT-1 print (clsPrintADT1) reads: the company CompID (tblpandtl), the
+    ''' company addresses (tblcmpmst), the auditors of the saved ADT-1 filings and their masters.
+    ''' </summary>
+    Public Function GetPrintADT1(ByVal CompID As Integer) As DataSet
+        Dim objcon As New ConClass(compdb)
+        Dim query As New System.Data.OleDb.OleDbCommand
+        Dim query_prop As New Collections.ArrayList
+        Dim table_prop As New Collections.ArrayList
+        Dim ds As New DataSet
+        Try
+            If objcon.Open Then
+                query_prop.Add("SELECT * FROM tblpandtl WHERE rocode = ?") : table_prop.Add("tblpandtl")
+                query.Parameters.AddWithValue("@rocode", CompID)
+                For Each name As String In {"tblcmpmst", "tblCFRApp", "tblForm", "tblMasters", "tblMasterDtl", "tblAMdtl", "tblMgtdtl"}
+                    query_prop.Add("SELECT * FROM " & name) : table_prop.Add(name)
+                Next
+                ds = objcon.GetDataSet(query, query_prop, table_prop)
+            End If
+        Catch ex As Exception
+        Finally
+            objcon.Close()
+        End Try
+        Return ds
+    End Function
+
+    ''' <summary>
     ''' This loads the AuditingStandard table and every FormADT_1 row without a filter, for
     ''' reporting. An empty DataSet is returned if opening or loading fails.
     ''' </summary>

@@ -4969,6 +4969,17 @@ Public Class GetRemotClassObject
     End Function
 #End Region
 
+#Region "FormADT_1_DALC_PrintADT1"
+    ''' <summary>
+    ''' Returns the tables the ADT-1 print reads for company CompId.
+    ''' </summary>
+    Public Function FormADT_1_DALC_PrintADT1(ByVal CompId As Integer) As DataSet
+        Dim obj As New FormADT_1_DALC(CompId)
+        FormADT_1_DALC_PrintADT1 = obj.GetPrintADT1(CompId)
+        obj.Dispose()
+    End Function
+#End Region
+
 #Region "FormADT_1_DALC_FormADT1"
     ''' <summary>
     ''' Returns the ADT-1 rows for masterId.

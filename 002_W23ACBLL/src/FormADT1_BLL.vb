@@ -245,6 +245,14 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
         Return ds
     End Function
     ''' <summary>
+    ''' The tables the ADT-1 print (clsPrintADT1.SetADT1Data) reads for company Compid.
+    ''' </summary>
+    Public Function GetPrintADT1(ByVal Compid As Integer) As DataSet
+        Dim objRemoteClass As New GetRemotClassObject
+        GetPrintADT1 = objRemoteClass.FormADT_1_DALC_PrintADT1(Compid)
+        objRemoteClass.Dispose()
+    End Function
+    ''' <summary>
     ''' Loads the form data that belongs to master record masterId of the company.
     ''' </summary>
     Public Function GetFrom_ADT1(ByVal Compid As Integer, ByVal masterId As Integer) As DataSet

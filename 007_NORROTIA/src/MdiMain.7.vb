@@ -221,6 +221,8 @@ Partial Public Class MdiMain
     Private Sub Prt_ADT1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles __n332078622e9d44ebffd2e1df.Click
         ' The filled form and its signed copy go to the Output folder beside the exe.
         Dim ADT1 As New clsPrintADT1(Application.StartupPath & "\Output\ADT-1.pdf", Application.StartupPath & "\Output\ADT-1_Signed.pdf")
+        ' The company worked on and the auditors of its saved ADT-1.
+        ADT1.SetADT1Data = New FormADT1_BLL().GetPrintADT1(GetassType)
         ADT1.PrintADT()
         ADT1.SignPdf()
     End Sub

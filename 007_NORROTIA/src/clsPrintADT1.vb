@@ -111,12 +111,14 @@ Public Class clsPrintADT1
     End Sub
 
     ''' <summary>
-    ''' Same drawing steps as PutText, but the font is requested under the name Arial; every field
+    ''' Same drawing steps as PutText, but in Helvetica (a PDF base font: the name "Arial" is no font iText knows); every field
     ''' on the form goes through this method.
     ''' </summary>
     Private Sub PutText7(ByRef cb As PdfContentByte, ByVal Texty As String, ByVal x As Integer, ByVal y As Integer)
+        ' An unset value (no row found) draws nothing.
+        If Texty Is Nothing Then Exit Sub
 
-        Dim bf3 As BaseFont = BaseFont.CreateFont("Arial", BaseFont.CP1252, BaseFont.NOT_EMBEDDED)
+        Dim bf3 As BaseFont = BaseFont.CreateFont(BaseFont.HELVETICA, BaseFont.CP1252, BaseFont.NOT_EMBEDDED)
         'Start the text object
         cb.SetColorFill(BaseColor.BLACK)
 
@@ -308,7 +310,7 @@ Public Class clsPrintADT1
     ''' (xPosition, yPosition) in page points, at the image's natural size.
     ''' </summary>
     Private Sub DrawImage(document As Document, ByRef cb As PdfContentByte, ByRef xPosition As Integer, ByVal yPosition As Integer)
-        Dim imgEx As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(Application.StartupPath & "\pdfdata\img.png")
+        Dim imgEx As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(Application.StartupPath & "\PDFData\img.png")
         ' The background colour is made from System.Drawing.Color.Transparent through BaseColor's
         ' Color constructor.
         imgEx.BackgroundColor = New BaseColor(Color.Transparent)

@@ -5182,3 +5182,16 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- Utilities
+-- ADT-1 print (clsPrintADT1): the company from the company master (tblpandtl: CIN as memreg, name as
+-- fname; tblcmpmst: its registered office address), the auditors of the saved ADT-1 filings (tblCFRApp:
+-- latest filing first, the filing's id as cfronr, the auditor's id as AppType, its place in the filing as
+-- AppTypeSrno) and their auditor master rows and addresses (tblForm, tblMasters, tblMasterDtl, tblAMdtl, tblMgtdtl).
+CREATE VIEW [tblpandtl] AS SELECT c.[id] AS [rocode], c.[CompanyName] AS [fname], m.[CompanyCIN] AS [memreg] FROM [comaster] c LEFT JOIN [tblCompanyMaster] m ON m.[Id] = c.[id];
+CREATE VIEW [tblcmpmst] AS SELECT r.[CompanyMasterId] AS [rocode], a.[Line1] AS [add1], a.[Line2] AS [add2], a.[District] AS [add3], a.[City] AS [city], IFNULL(a.[StateId], 0) AS [state], IFNULL(a.[CountryID], 0) AS [country], a.[Pin] AS [pin], a.[email] AS [email] FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID];
+CREATE VIEW [tblCFRApp] AS SELECT CAST(d.[MasterID] AS TEXT) AS [cfronr], CAST(d.[AuditorId] AS INTEGER) AS [AppType], CAST((SELECT COUNT(*) FROM [ADT1_AuditorDetails] b WHERE b.[MasterID] = d.[MasterID] AND b.[ID] <= d.[ID]) AS TEXT) AS [AppTypeSrno] FROM [ADT1_AuditorDetails] d ORDER BY d.[MasterID] DESC, d.[ID];
+CREATE VIEW [tblForm] AS SELECT [id] AS [formID], [auditor_name] AS [name], 0 AS [Levee], NULL AS [adat1fee], NULL AS [addfee], [id] AS [mastercode] FROM [AuditorMaster];
+CREATE VIEW [tblMasters] AS SELECT [id] AS [mastercode], [id] AS [refid] FROM [AuditorMaster];
+CREATE VIEW [tblMasterDtl] AS SELECT [id] AS [code], [id] AS [refid] FROM [AuditorMaster];
+CREATE VIEW [tblAMdtl] AS SELECT l.[AuditorMasterId] AS [formID], a.[Line1] AS [add1], a.[Line2] AS [add2], a.[City] AS [add3], IFNULL(a.[StateId], 0) AS [state], a.[Pin] AS [pin], a.[email] AS [email] FROM [AuditorAddress] l INNER JOIN [Address] a ON a.[Id] = l.[AddressID];
+CREATE VIEW [tblMgtdtl] AS SELECT [id] AS [formID], [display_name] AS [shortname], [auditor_name] AS [name], NULL AS [designation], [id] AS [mastercode] FROM [AuditorMaster];

@@ -277,17 +277,43 @@ Namespace Utilities
         End Sub
 
         <Fact>
-        Public Sub PrintAdt1WritesTheFormFromTheShippedTemplate()
+        Public Sub PrintAdt1WritesTheCompanyAndItsAuditorFromTheSavedAdt1()
+            ' The company (CIN, registered office) and an auditor with its address, as their masters save them.
+            SavedCompany.Save("Acme Private Limited", Sub(c)
+                                                          c.Data_CompanyMaster.CompanyCIN = "U12345MH2020PTC123456"
+                                                          c.Data_AddressReg.Line1 = "12 Marine Drive"
+                                                          c.Data_AddressReg.City = "Mumbai"
+                                                          c.Data_AddressReg.email = "info@acme.in"
+                                                      End Sub)
+            CLSCompny.c_CompId = 1
+            Dim auditor As New W23ACBLL.AuditorMaster
+            auditor.Data_AuditMaster.AuditorName = "Shah and Co" : auditor.Data_AuditMaster.DisplayName = "Shah"
+            auditor.AddAuditorList()
+            auditor.Data_AddressAuditor.Line1 = "4 Park Street" : auditor.Data_AddressAuditor.Pin = "700016" : auditor.Data_AddressAuditor.email = "audit@shah.in"
+            auditor.AddAuditorAdress()
+            Assert.True(auditor.Insert(BrasatiaException.BrasatiaException.getNewObject(), 1))
+            ' The ADT-1 filing that appoints it, as the ADT-1 screen's save sends it.
+            Dim adt1 As New W23ACBLL.FormADT1_BLL
+            adt1.Data_MasterFormADT_1.Id = 0 : adt1.ADDMasterFormADT_1()
+            adt1.Data_ADT1_AuditorDetails.ID = 0 : adt1.Data_ADT1_AuditorDetails.AuditorId = 1 : adt1.AddADT1_AuditorDetailsList()
+            Assert.True(adt1.Insert(1, BrasatiaException.BrasatiaException.getNewObject()) > 0)
             ' The launcher reads the template and writes beside the running exe.
             Dim exe As String = Application.StartupPath
             Directory.CreateDirectory(Path.Combine(exe, "PDFData"))
             Directory.CreateDirectory(Path.Combine(exe, "Output"))
-            IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PDFData", "ADT-1_25092017.pdf"), Path.Combine(exe, "PDFData", "ADT-1_25092017.pdf"), True)
+            For Each name As String In {"ADT-1_25092017.pdf", "img.png"}
+                IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PDFData", name), Path.Combine(exe, "PDFData", name), True)
+            Next
             Try
                 Launch(New MdiMain, "Prt_ADT1_Click")
                 Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(exe, "Output", "ADT-1.pdf"))
-                Assert.Equal(1, reader.NumberOfPages)
+                Dim page As String = Text.Encoding.ASCII.GetString(reader.GetPageContent(1))
                 reader.Close()
+                ' The kerned runs joined: [(Acme Pr)-15(iv)25(ate Limited)] is the text "Acme Private Limited".
+                page = Text.RegularExpressions.Regex.Replace(page, "\)-?\d+\(", "")
+                For Each printed As String In {"(Acme Private Limited)", "(U12345MH2020PTC123456)", "(12 Marine Drive)", "(info@acme.in)", "(Shah and Co)", "(4 Park Street)", "(700016)", "(audit@shah.in)"}
+                    Assert.Contains(printed, page)
+                Next
             Finally
                 Directory.Delete(Path.Combine(exe, "PDFData"), True)
                 Directory.Delete(Path.Combine(exe, "Output"), True)
