@@ -306,7 +306,7 @@ Public Class clsPrintADT1
     End Function
 
     ''' <summary>
-    ''' Loads pdfdata\img.png from the startup folder on each call and pins its lower-left corner at
+    ''' Loads PDFData\img.png from the startup folder on each call and pins its lower-left corner at
     ''' (xPosition, yPosition) in page points, at the image's natural size.
     ''' </summary>
     Private Sub DrawImage(document As Document, ByRef cb As PdfContentByte, ByRef xPosition As Integer, ByVal yPosition As Integer)

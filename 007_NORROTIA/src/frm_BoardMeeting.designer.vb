@@ -6,7 +6,7 @@ Partial Class frm_BoardMeeting
     Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent() Handles MyBase.Load, DataGridView1.DataError, DataGridView1.CellContentClick, _GrpDataGridView.MouseClick, _GrpDataGridView.CellMouseClick, _txtConfirmTerms.KeyDown, _Listview1.DragEnter, _Listview1.ItemDrag
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle

@@ -45,6 +45,21 @@ Namespace Meetings
             Assert.Empty(list.Items)
         End Sub
 
+        ' The board meeting document opens from the drafting window with what Sendoption loaded into its
+        ' controls; showing it builds no second set over them. (Its save stops at the hidden Isvalid.)
+        <Fact>
+        Public Sub BoardMeetingDocumentShowsTheControlsItsSendoptionFilled()
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim f As New frm_BoardMeeting
+            f.MdiParent = host
+            f.Sendoption()
+            Dim count As Integer = f.Controls.Count
+            Shown(f)
+            Assert.Equal(count, f.Controls.Count)
+            Assert.Single(f.Controls.Find("_btnClose", True))
+        End Sub
+
         ' The extract opens frm_ExtractMinutBM, whose showTemp stops at the hidden A.k.sj(915104): the
         ' launcher keeps no form that failed to load, so the next click tries again rather than focus it.
         <Fact>
