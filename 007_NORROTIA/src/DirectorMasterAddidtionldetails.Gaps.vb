@@ -75,9 +75,36 @@ Partial Class DirectorMasterAddidtionldetails
     End Sub
     Friend Sub cls_disabled(ParamArray args() As Object)
     End Sub
+    ' The chosen director's saved address, as the list holds it: its id (a re-save updates it) and boxes.
     Friend Sub filllstadres(ParamArray args() As Object)
+        Dim r As DataRow = dsDirecot.Tables("Directorsdetail").Select("Id=" & iMasterId)(0)
+        iAddressID = Val(CStrN(r("AddressId")))
+        txtDirectorAddressD1.Text = CStrN(r("Line1"))
+        txtDirectorAddressD2.Text = CStrN(r("Line2"))
+        txtDirectorAddressD3.Text = CStrN(r("City"))
+        txtDirectorAddressD4.Text = CStrN(r("email"))
+        txtDirectorAddressD5.Text = CStrN(r("Pin"))
+        txtDirectorAddressT1.Text = CStrN(r("Phone"))
+        txtDirectorAddressT2.Text = CStrN(r("PhoneCode"))
+        txtDirectorAddressT3.Text = CStrN(r("Fax"))
+        cmbStateName.Text = CStrN(r("StateDetail"))
     End Sub
+    ' The chosen director's saved details, as the list holds them: their id (a re-save updates them),
+    ' boxes and options, read back with the values lstvwDirector_Add stores.
     Friend Sub cls_filllstdetail(ParamArray args() As Object)
+        Dim r As DataRow = dsDirecot.Tables("Directorsdetail").Select("Id=" & iMasterId)(0)
+        iDetailId = Val(CStrN(r("DetailId")))
+        txtBirthplace.Text = CStrN(r("BirthPlace"))
+        optBritishCitizen.Checked = iDetailId > 0 AndAlso Val(CStrN(r("Citizen"))) = 0
+        optforeignCitizen.Checked = Val(CStrN(r("Citizen"))) = 1
+        chkLimited.Checked = CStrN(r("wether")) = "2"
+        optResident.Checked = Val(CStrN(r("ResidentalAdd"))) = 1
+        optNonResident.Checked = Val(CStrN(r("ResidentalAdd"))) = 2
+        optSold.Checked = iDetailId > 0 AndAlso Val(CStrN(r("FlagN1"))) = 0
+        optAllotment.Checked = Val(CStrN(r("FlagN1"))) = 1
+        txtFahtherFName.Text = CStrN(r("Fath_FName"))
+        txtFahtherLName.Text = CStrN(r("Fath_LName"))
+        txtFahtherMidName.Text = CStrN(r("Fath_MidName"))
     End Sub
     Friend Sub AddlandDetail(ParamArray args() As Object)
     End Sub

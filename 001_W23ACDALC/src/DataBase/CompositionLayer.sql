@@ -5153,8 +5153,9 @@ CREATE TABLE [20D_CertificateMaster] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE
 );
--- The directors under the names the director additional-details screen lists.
-CREATE VIEW [Directorsdetail] AS SELECT ID AS Id, FName AS FirstName, MName AS Surname, LName AS LastName, '' AS ShortName, '' AS DabitorCreditor, 0 AS FlagForWebsite FROM DirectorMast;
+-- The directors under the names the director additional-details screen lists, each with its latest
+-- saved additional details (DirecorAddDetail, MasterId) and their address (linked by DirCorrespAdd).
+CREATE VIEW [Directorsdetail] AS SELECT m.ID AS Id, m.FName AS FirstName, m.MName AS Surname, m.LName AS LastName, '' AS ShortName, '' AS DabitorCreditor, 0 AS FlagForWebsite, d.Id AS DetailId, d.BirthPlace, d.Citizen, d.wether, d.ResidentalAdd, d.FlagN1, d.Fath_FName, d.Fath_LName, d.Fath_MidName, a.Id AS AddressId, a.Line1, a.Line2, a.City, a.email, a.Pin, a.Phone, a.PhoneCode, a.Fax, a.StateDetail FROM DirectorMast m LEFT JOIN DirecorAddDetail d ON d.Id = (SELECT MAX(Id) FROM DirecorAddDetail WHERE MasterId = m.ID) LEFT JOIN DirCorrespAdd c ON c.DirectorMasterId = d.Id LEFT JOIN Address a ON a.Id = c.AddressId;
 -- The directors and their designations under the names the register of directors reads (Frmregdir).
 CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstName, MName AS MiddleName, LName AS Lastname, DIN AS DIN_DPIN_PAN, DesignationID, FName AS fldForNameEng, MName AS fldForNameArb, LName AS fldForCodeLP FROM DirectorMast;
 CREATE VIEW [DESIGNATION] AS SELECT Id AS DesignationID, Designation FROM DesignationMas;
