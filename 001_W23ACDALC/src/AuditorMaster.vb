@@ -351,7 +351,7 @@ Public Class AuditorMaster
             ' Commits only when both updates reported rows. Exceptions are swallowed without
             ' setting Message, so the Message from before the failure decides the outcome.
             If objWebException.Message = "DBOK" Then
-                objConnection.Commit()
+                ret = objConnection.Commit()
             Else
                 objConnection.RollBack()
                 ret = False

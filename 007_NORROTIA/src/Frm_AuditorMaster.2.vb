@@ -102,7 +102,8 @@ Partial Public Class Frm_AuditorMaster
         objException = BrasatiaException.BrasatiaException.getNewObject()
         objAuditor = New W23ACBLL.AuditorMaster
         With objAuditor.Data_AuditMaster
-
+            ' An auditor opened from the list (fillauditorlist) keeps its id and its address's id.
+            .ID = mi_AuditorId
             .AuditorName = wtb_auditor_name.Text
             .DisplayName = txtDisplayname.Text
             ' Category is "2" when the second radio button is checked and "1" otherwise; the two
@@ -116,6 +117,7 @@ Partial Public Class Frm_AuditorMaster
         End With
         objAuditor.AddAuditorList()
         With objAuditor.Data_AddressAuditor
+            .Id = mi_AddressId
             .Line1 = wtb_address.Text
             .Line2 = txtAddr2.Text
             .Pin = txtpin.Text
@@ -141,7 +143,8 @@ Partial Public Class Frm_AuditorMaster
 
         ' Cleanup runs before Loadgrid, so the list reloads while the input fields are empty and
         ' the ids are already back to 0.
-        If objAuditor.Insert(objException, GlobaldtInstDate) Then
+        ' An auditor opened from the list is updated, a new one inserted.
+        If If(mi_AuditorId > 0, objAuditor.Update(GlobaldtInstDate, objException), objAuditor.Insert(objException, GlobaldtInstDate)) Then
             Cleanup()
             oWaitObj.Close()
             Loadgrid()

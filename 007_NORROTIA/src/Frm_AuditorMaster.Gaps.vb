@@ -66,6 +66,8 @@ Partial Class Frm_AuditorMaster
         txtDisplayname.Text = ReturnString(auditor(ColName_DisplayName))
         wtb_Auditor_Int.Text = ReturnString(auditor(ColName_MembershipNum))
         txtpan.Text = ReturnString(auditor(ColName_PAN))
+        ' The boxes the save checks are checked as on leaving them, so the auditor can be saved again.
+        txtpan.ValidateText()
         If ds.Tables("AuditorAddress") Is Nothing OrElse ds.Tables("AuditorAddress").Rows.Count = 0 Then Exit Sub
         Dim address As DataRow = ds.Tables("AuditorAddress").Rows(0)
         mi_AddressId = CInt(ReturnValue(address("Id"), 0))
@@ -73,6 +75,7 @@ Partial Class Frm_AuditorMaster
         wtb_City.Text = ReturnString(address("City"))
         txtpin.Text = ReturnString(address("Pin"))
         wtb_Email.Text = ReturnString(address("email"))
+        wtb_Email.ValidateText()
         wtb_Tele_No.Text = ReturnString(address("Phone"))
         cbocountry.SelectedIndex = cbocountry.Items.IndexOf(GetCountryName(CInt(ReturnValue(address("CountryID"), 0))).Trim)
         ' Save keeps an Indian state by its id and any other by its text.

@@ -153,8 +153,18 @@ Namespace CompanyPeople
             Assert.Contains(Shown, Function(s) s.Contains("First Select Director"))
             names.SelectedIndex = 1
             Member(Of Control)(frm, "txtBirthplace").Text = "Pune"
+            Member(Of Control)(frm, "txtDirectorAddressD1").Text = "1 Main Road"
             Member(Of Button)(frm, "btnSave").PerformClick()
             Assert.Equal("Pune", CStr(Query("select BirthPlace from DirecorAddDetail").Rows(0)(0)))
+            ' Reopened and the director chosen, the details come back; saved again, they are updated.
+            Dim reopened As New DirectorMasterAddidtionldetails
+            reopened.SendOption(0)
+            Open(reopened)
+            Member(Of ComboBox)(reopened, "cmbDirectorName").SelectedIndex = 1
+            Assert.Equal({"Pune", "1 Main Road"}, {"txtBirthplace", "txtDirectorAddressD1"}.Select(Function(n) Member(Of Control)(reopened, n).Text))
+            Member(Of Control)(reopened, "txtBirthplace").Text = "Mumbai"
+            Member(Of Button)(reopened, "btnSave").PerformClick()
+            Assert.Equal({"Mumbai|1 Main Road"}, Query("select d.BirthPlace, a.Line1 from DirecorAddDetail d left join DirCorrespAdd c on c.DirectorMasterId = d.Id left join Address a on a.Id = c.AddressId").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
 
         <Fact>
@@ -210,6 +220,12 @@ Namespace CompanyPeople
             Invoke(reopened, "fillauditorlist")
             Assert.Equal({"Mehta and Co", "Mehta", "ABCDE1234F", "1 Main Road", "411001", "India", "MAHARASHTRA"},
                          {"wtb_auditor_name", "txtDisplayname", "txtpan", "wtb_address", "txtpin", "cbocountry", "cbostate"}.Select(Function(n) Field(Of Control)(reopened, n).Text))
+            ' Saved again, the auditor is updated, not taken for a second one.
+            Field(Of Control)(reopened, "txtDisplayname").Text = "Mehta CA"
+            Field(Of Control)(reopened, "wtb_City").Text = "Mumbai"
+            Member(Of Button)(reopened, "btn_Apply").PerformClick()
+            Assert.Equal("|Auditor Master Data Saved Successfully", Shown.Last().Substring(Shown.Last().IndexOf("|"c)))
+            Assert.Equal({"Mehta CA|Mumbai"}, Query("select m.display_name, a.City from AuditorMaster m, AuditorAddress l, Address a where l.AuditorMasterId = m.id and a.Id = l.AddressID").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
     End Class
 End Namespace
