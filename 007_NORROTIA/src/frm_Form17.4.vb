@@ -37,15 +37,15 @@ Partial Public Class frm_Form17
     ''' </summary>
     Private Delegate Sub delgTASK()
     ''' <summary>
-    ''' Finds the Form17Group row whose Id equals the label's Tag and puts its trimmed DataInput in
+    ''' Finds the Form17Group row whose ElementName equals the label's Tag and puts its trimmed DataInput in
     ''' the text box; the row's Id goes into the box's Tag, so the next Save sends it back as the
     ''' record ID. With no matching row the box keeps its current text and Tag.
     ''' </summary>
     Private Sub LoadData(ByVal lbl As Label, ByVal Ctrl As TextBox)
         If Not ds Is Nothing Then
             If Not ds.Tables(DBTableNames.Form17Group) Is Nothing Then
-                ' The Tag is placed between quotes in the filter, so a Tag of 12 builds Id='12'.
-                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select("Id='" & lbl.Tag & "'")
+                ' The Tag is placed between quotes in the filter, so a Tag of BCIN builds ElementName='BCIN'.
+                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select(ColumnDP1C & lbl.Tag & ColumnDP4C)
                 If dr.Length > 0 Then
                     Ctrl.Text = NullToString(dr(0)("DataInput")).Trim()
                     Ctrl.Tag = NullToValue(dr(0)("Id"), "0")
@@ -60,7 +60,7 @@ Partial Public Class frm_Form17
     Private Sub LoadData(ByVal lbl As Label, ByVal Ctrl As WebControl.WebCombo)
         If Not ds Is Nothing Then
             If Not ds.Tables(DBTableNames.Form17Group) Is Nothing Then
-                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select("Id='" & lbl.Tag & "'")
+                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select(ColumnDP1C & lbl.Tag & ColumnDP4C)
                 If dr.Length > 0 Then
                     Ctrl.Text = setCode(CInt(NullToValue(dr(0)("DataInput"), "0")))
                     Ctrl.Tag = NullToValue(dr(0)("Id"), "0")
@@ -74,7 +74,7 @@ Partial Public Class frm_Form17
     Private Sub LoadData_int(ByVal lbl As Label, ByVal Ctrl As WebControl.WebCombo)
         If Not ds Is Nothing Then
             If Not ds.Tables(DBTableNames.Form17Group) Is Nothing Then
-                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select("Id='" & lbl.Tag & "'")
+                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select(ColumnDP1C & lbl.Tag & ColumnDP4C)
                 If dr.Length > 0 Then
                     Ctrl.Text = setCode_int(CInt(NullToValue(dr(0)("DataInput"), "0")))
                     Ctrl.Tag = NullToValue(dr(0)("Id"), "0")
@@ -88,7 +88,7 @@ Partial Public Class frm_Form17
     Private Sub LoadData_ivalid(ByVal lbl As Label, ByVal Ctrl As WebControl.WebCombo)
         If Not ds Is Nothing Then
             If Not ds.Tables(DBTableNames.Form17Group) Is Nothing Then
-                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select("Id='" & lbl.Tag & "'")
+                Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select(ColumnDP1C & lbl.Tag & ColumnDP4C)
                 If dr.Length > 0 Then
                     Ctrl.Text = setCode_ivalid(CInt(NullToValue(dr(0)("DataInput"), "0")))
                     Ctrl.Tag = NullToValue(dr(0)("Id"), "0")

@@ -15,12 +15,13 @@ Partial Class frm_Form17
         If p1 Is Nothing OrElse IsDBNull(p1) Then Return ""
         Return CStr(p1)
     End Function
-    Private ColumnDP1C As Object
-    Private ColumnDP4C As Object
-    Private ColumnDP5C As Object
-    Private ColumnDP8C As Object
+    ' A saved row is found by its ElementName (the label's Tag); its value is DataInput and its key ID.
+    Private Const ColumnDP1C As String = "ElementName='"
+    Private Const ColumnDP4C As String = "'"
+    Private Const ColumnDP5C As String = "ID"
+    Private Const ColumnDP8C As String = "DataInput"
     Friend NotInheritable Class DBTableNames
-        Public Shared Form17Group As Object
+        Public Const Form17Group As String = Table_Form17
     End Class
     Private DateAndTimeFormat As Object
     Private DefaultInvestorTypeId As Object
@@ -90,17 +91,17 @@ Partial Class frm_Form17
     Friend WithEvents lblAutho1IndustryA3 As New Label
     Friend WithEvents lblAutho1OtherNames3 As New Label
     Friend WithEvents lblAuthorizedRepresentati1 As New Label
-    Friend WithEvents lblBCIN As New Label
+    Friend WithEvents lblBCIN As New Label With {.Tag = "BCIN"}
     Friend WithEvents lblConfirm As New Label
-    Friend WithEvents lblDIN As New Label
+    Friend WithEvents lblDIN As New Label With {.Tag = "DIN"}
     Friend WithEvents lblDeclarationName1 As New Label
     Friend WithEvents lblDepartmentcode1 As New Label
-    Friend WithEvents lblFY As New Label
-    Friend WithEvents lblFinYear As New Label
-    Friend WithEvents lblFinacialAdviser As New Label
-    Friend WithEvents lblFinadvisCIN As New Label
-    Friend WithEvents lblFinadvisEmail As New Label
-    Friend WithEvents lblFinancialadviseraddress As New Label
+    Friend WithEvents lblFY As New Label With {.Tag = "FY"}
+    Friend WithEvents lblFinYear As New Label With {.Tag = "FinYear"}
+    Friend WithEvents lblFinacialAdviser As New Label With {.Tag = "FinacialAdviser"}
+    Friend WithEvents lblFinadvisCIN As New Label With {.Tag = "FinadvisCIN"}
+    Friend WithEvents lblFinadvisEmail As New Label With {.Tag = "FinadvisEmail"}
+    Friend WithEvents lblFinancialadviseraddress As New Label With {.Tag = "Financialadviseraddress"}
     Friend WithEvents lblFromDate As New Label
     Friend WithEvents lblLegalPerson As New Label
     Friend WithEvents lblOtherName1 As New Label
@@ -114,22 +115,22 @@ Partial Class frm_Form17
     Friend WithEvents lblSubmissionD0 As New Label
     Friend WithEvents lblTaxOfficerPartyName1 As New Label
     Friend WithEvents lblTin1 As New Label
-    Friend WithEvents lblapprvadhs As New Label
-    Friend WithEvents lblaudfilatlrn As New Label
-    Friend WithEvents lblauditorexpln As New Label
-    Friend WithEvents lblautosufidcl As New Label
-    Friend WithEvents lblautosufidclyesno As New Label
-    Friend WithEvents lblchoicenfra As New Label
-    Friend WithEvents lbldateofapointmnt As New Label
-    Friend WithEvents lbldfilatlrn As New Label
-    Friend WithEvents lbldinnwords As New Label
-    Friend WithEvents lbldtedadhsn As New Label
-    Friend WithEvents lblfilatlrn As New Label
-    Friend WithEvents lblfinadvisName As New Label
-    Friend WithEvents lbliepfarticle As New Label
-    Friend WithEvents lblorgcategory As New Label
-    Friend WithEvents lblspacein As New Label
-    Friend WithEvents lblssgdadhsn As New Label
+    Friend WithEvents lblapprvadhs As New Label With {.Tag = "apprvadhs"}
+    Friend WithEvents lblaudfilatlrn As New Label With {.Tag = "audfilatlrn"}
+    Friend WithEvents lblauditorexpln As New Label With {.Tag = "auditorexpln"}
+    Friend WithEvents lblautosufidcl As New Label With {.Tag = "autosufidcl"}
+    Friend WithEvents lblautosufidclyesno As New Label With {.Tag = "autosufidclyesno"}
+    Friend WithEvents lblchoicenfra As New Label With {.Tag = "choicenfra"}
+    Friend WithEvents lbldateofapointmnt As New Label With {.Tag = "dateofapointmnt"}
+    Friend WithEvents lbldfilatlrn As New Label With {.Tag = "dfilatlrn"}
+    Friend WithEvents lbldinnwords As New Label With {.Tag = "dinnwords"}
+    Friend WithEvents lbldtedadhsn As New Label With {.Tag = "dtedadhsn"}
+    Friend WithEvents lblfilatlrn As New Label With {.Tag = "filatlrn"}
+    Friend WithEvents lblfinadvisName As New Label With {.Tag = "finadvisName"}
+    Friend WithEvents lbliepfarticle As New Label With {.Tag = "iepfarticle"}
+    Friend WithEvents lblorgcategory As New Label With {.Tag = "orgcategory"}
+    Friend WithEvents lblspacein As New Label With {.Tag = "spacein"}
+    Friend WithEvents lblssgdadhsn As New Label With {.Tag = "ssgdadhsn"}
     Friend WithEvents rbtiepfarticle As New RadioButton
     Friend WithEvents rchoicenfra As New RadioButton
     Private Sub save_details_doc()
@@ -143,7 +144,38 @@ Partial Class frm_Form17
     Private Function setCode_ivalid(ByVal p1 As Object) As Object
         Return Nothing
     End Function
+    ''' <summary>
+    ''' Reads back the rows saved under primarykey: each control shows its value and keeps its row's
+    ''' ID in its Tag, so the next save updates those rows.
+    ''' </summary>
     Private Sub thread()
+        ds = New W23ACBLL.Form17_BLL().GetData_Form17(ApplicationIDGLOBAL, FormType, primarykey)
+        _Data = ds
+        LoadDtpDate(lblFinYear, dtpFinYear)
+        LoadDtpDate(lblfilatlrn, dtpfilatlrn)
+        LoadDtpDate(lbldateofapointmnt, dtpdateofapointmnt)
+        LoadDtpDate(lblaudfilatlrn, dtpaudfilatlrn)
+        LoadData(lblautosufidclyesno, rbtautosufidclyesno)
+        LoadData(lbliepfarticle, rbtiepfarticle)
+        LoadData(lblchoicenfra, rchoicenfra)
+        LoadData(lblFinacialAdviser, cmbFinacialAdviser)
+        LoadData(lblauditorexpln, cmbauditorexpln)
+        LoadData(lblorgcategory, cmborgcategory)
+        For Each p As Object() In New Object()() {New Object() {lblautosufidcl, txtautosufidcl}, New Object() {lblBCIN, txtBCIN}, New Object() {lblDIN, txtDIN}, New Object() {lbldinnwords, txtdinnwords}, New Object() {lblspacein, txtspacein}, New Object() {lblapprvadhs, txtapprvadhs}, New Object() {lblFY, txtFY}, New Object() {lbldtedadhsn, txtdtedadhsn}, New Object() {lblssgdadhsn, txtssgdadhsn}, New Object() {lbldfilatlrn, txtdfilatlrn}, New Object() {lblFinadvisCIN, txtFinadvisCIN}, New Object() {lblfinadvisName, txtfinadvisName}, New Object() {lblFinancialadviseraddress, txtFinancialadviseraddress}, New Object() {lblFinadvisEmail, txtFinadvisEmail}}
+            LoadData(CType(p(0), Label), CType(p(1), TextBox))
+        Next
+    End Sub
+    ''' <summary>A saved choice as AddForm stores it (0 = checked); the row's ID goes into the button's Tag.</summary>
+    Private Sub LoadData(ByVal lbl As Label, ByVal Ctrl As RadioButton)
+        If ds Is Nothing OrElse ds.Tables(DBTableNames.Form17Group) Is Nothing Then Return
+        Dim dr() As DataRow = ds.Tables(DBTableNames.Form17Group).Select(ColumnDP1C & lbl.Tag & ColumnDP4C)
+        If dr.Length > 0 Then Ctrl.Checked = (NullToString(dr(0)("DataInput")) = "0") : Ctrl.Tag = dr(0)("ID")
+    End Sub
+    ''' <summary>A form opened with a saved form's id (the chooser's update) shows that form's rows.</summary>
+    Private Sub bkw_loaddata_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bkw_loaddata.DoWork
+        If Form17_ID <= 0 Then Return
+        primarykey = Form17_ID
+        Me.Invoke(New delgTASK(AddressOf thread))
     End Sub
     Friend WithEvents txtFY As New TextBox
     Friend WithEvents txtapprvadhs As New TextBox
