@@ -32,7 +32,7 @@ Public Class XMLData66_DALC : Implements IDisposable
 				' paramlist and valuelist are parallel: entry i of one pairs with entry i of
 				' the other, so both must always be added to together.
 				paramlist.Add("ScheduleData")
-				valuelist.Add("Def")
+				valuelist.Add("tbl_XMLData66")
 				paramlist.Add("PARACOMP")
 				valuelist.Add("ID")
 				cmdObj.CommandType = CommandType.StoredProcedure

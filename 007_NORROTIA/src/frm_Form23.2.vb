@@ -2042,7 +2042,8 @@ Partial Public Class frm_Form23
         ' The signatory's designation is the list the loader fills (FillDetailsAboutRelatedPartyList).
         Me.nca358758f6d27e6cf4527293 = Me.cmbDesignationM
         Me.Controls.Add(Me.nca358758f6d27e6cf4527293)
-        Me.n57a811f1ed181bb2fd2786c1 = New WebControl.WebCombo()
+        ' The signatory's name is the statutory auditors' list the loader fills (FillStatutoryAuditorInformation).
+        Me.n57a811f1ed181bb2fd2786c1 = Me.cmbName
         Me.Controls.Add(Me.n57a811f1ed181bb2fd2786c1)
         Me.ne8546cc76760ca144478fd5a = New WebControl.WebTextBox()
         Me.Controls.Add(Me.ne8546cc76760ca144478fd5a)

@@ -10,7 +10,12 @@ Partial Public Class frm_Form23
     Private Const MSG_GBL_TITLE As String = ""
     Private Const btnAuditorsReportAdd As String = ""
     Private Const btnAuditorsReportAddNew As String = ""
-    Private Const GBL_FormNumber As Integer = 0
+    ' The company the auditor list is read for (XMLData66_BLL.GetData takes it as Compid).
+    Private ReadOnly Property GBL_FormNumber As Integer
+        Get
+            Return CompanyID
+        End Get
+    End Property
     Friend WithEvents necabcf9456f655b8133caeb0 As New CheckBox
     Friend WithEvents n2f0fd1e89b8de1d57292742e As New CheckBox
     Friend WithEvents n36a9e7f1c95b82ffb99743e0 As New CheckBox

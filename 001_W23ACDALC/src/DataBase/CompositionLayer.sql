@@ -5182,3 +5182,7 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- EForms1b
+-- Form 23's signatory list (XMLData66_DALC.GetData runs "ScheduleData"): the auditors saved in the
+-- auditor master, each with its id as the item value the form saves and finds again.
+CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id] FROM [AuditorMaster];

@@ -9,6 +9,7 @@ Namespace EForms1
         <Fact>
         Public Sub Form23ChecksTheFilingTypeThenSavesForTheYearAndComesBack()
             Query("insert into DesignationMas (Designation) values ('Director')")
+            Query("insert into AuditorMaster (auditor_name) values ('Anil Kumar')")
             Launch(Main, "ITRRIT_Form23")
             Dim frm = Opened(Of frm_Form23)()
             Dim tabs = Field(Of TabControl)(frm, "n332078622e9d44ebffd2e1df")
@@ -28,7 +29,8 @@ Namespace EForms1
             Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked = True
             ' The designation list is the one the form's loader fills, with the first designation chosen.
             Assert.Equal("Director", Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text)
-            Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text = "Anil Kumar"
+            ' The signatory list is the auditors' list the loader fills, with the first chosen.
+            Assert.Equal("Anil Kumar", Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text)
             Field(Of Button)(frm, "cmdSave").PerformClick()
             Pump()
             Field(Of Button)(frm, "cmdSave").PerformClick()
@@ -37,6 +39,7 @@ Namespace EForms1
             Assert.Equal(1, rows.Rows.Count)
             Assert.Equal("Mumbai", rows.Rows(0)("dataInput3"))
             Assert.Equal("1", rows.Rows(0)("DataInput5").ToString)
+            Assert.Equal("1", rows.Rows(0)("DataInput11").ToString)
             Assert.Equal(CLng(Year), CLng(rows.Rows(0)("FinYear")))
             frm.Close()
 
@@ -56,9 +59,8 @@ Namespace EForms1
             Assert.True(Field(Of CheckBox)(frm, "n83891d7fe85c33e52c8b4e58").Checked)
             Assert.True(Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked)
             Assert.Equal("Director", Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text)
+            Assert.Equal("Anil Kumar", Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text)
             Field(Of TextBox)(frm, "ne7cf46a078fed4fafd0b5e3a").Text = "Pune"
-            ' Nothing lists the signatories, so the name is typed again.
-            Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text = "Anil Kumar"
             Field(Of Button)(frm, "cmdSave").PerformClick()
             Pump()
             rows = Query("SELECT * FROM tblForm23")
