@@ -11,9 +11,9 @@ Public Class ClsRtf
     Public outputpath As String = ""
     ''' <summary>
     ''' Working folder under the startup path where template copies and the filled-in report from
-    ''' LoadRptInFrm are written.
+    ''' LoadRptInFrm are written (FormR, where the affidavit screen opens the report).
     ''' </summary>
-    Private rtfsessionpath As String = Application.StartupPath & "\Temp\"
+    Private rtfsessionpath As String = Application.StartupPath & "\FormR\"
     ''' <summary>
     ''' Tree shared by ReadFileForFormReport, LoadRptInFrm and AddValueWithCtrl; each of them
     ''' replaces it with a freshly loaded document before walking its control nodes.

@@ -39,6 +39,9 @@ Namespace EForms1
             Dim page = Field(Of TabPage)(doc, "TabPage2")
             Assert.Contains("lbl_Director name", page.Controls.OfType(Of Label)().Select(Function(l) l.Text))
             Assert.Contains("DirectorName;", page.Controls.OfType(Of TextBox)().Select(Function(t) CStr(t.Tag)))
+            ' The preview is the affidavit template, made in the folder the screen opens it from.
+            Dim viewer = Field(Of Control)(doc, "AxFramerControl1")
+            Assert.Contains("AFFIDAVIT OF DIRECTOR", viewer.Controls.OfType(Of RichTextBox)().Single().Text)
         End Sub
     End Class
 End Namespace
