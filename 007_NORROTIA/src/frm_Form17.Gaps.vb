@@ -23,9 +23,10 @@ Partial Class frm_Form17
     Friend NotInheritable Class DBTableNames
         Public Const Form17Group As String = Table_Form17
     End Class
-    Private DateAndTimeFormat As Object
+    ' The time stamp in the temporary XML file's name, and that file's extension.
+    Private Const DateAndTimeFormat As String = "ddMMyyyyHHmmss"
     Private DefaultInvestorTypeId As Object
-    Private FileNAMExmlXTN As Object
+    Private Const FileNAMExmlXTN As String = ".xml"
     Private Function GeneratePDF() As Object
         Return Nothing
     End Function
