@@ -5235,3 +5235,7 @@ CREATE VIEW [tblMasters] AS SELECT [id] AS [mastercode], [id] AS [refid] FROM [A
 CREATE VIEW [tblMasterDtl] AS SELECT [id] AS [code], [id] AS [refid] FROM [AuditorMaster];
 CREATE VIEW [tblAMdtl] AS SELECT l.[AuditorMasterId] AS [formID], a.[Line1] AS [add1], a.[Line2] AS [add2], a.[City] AS [add3], IFNULL(a.[StateId], 0) AS [state], a.[Pin] AS [pin], a.[email] AS [email] FROM [AuditorAddress] l INNER JOIN [Address] a ON a.[Id] = l.[AddressID];
 CREATE VIEW [tblMgtdtl] AS SELECT [id] AS [formID], [display_name] AS [shortname], [auditor_name] AS [name], NULL AS [designation], [id] AS [mastercode] FROM [AuditorMaster];
+-- EForms1b
+-- Form 23's signatory list (XMLData66_DALC.GetData runs "ScheduleData"): the auditors saved in the
+-- auditor master, each with its id as the item value the form saves and finds again.
+CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id] FROM [AuditorMaster];
