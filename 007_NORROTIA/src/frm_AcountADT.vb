@@ -357,15 +357,15 @@ Public Class frm_AcountADT
         fmo.Select()
     End Sub
     ''' <summary>
-    ''' Builds the temp copy in Temp, named from the prefix plus "A1.doc", after deleting any stale
+    ''' Builds the temp copy in the working folder ClsPrintRtf writes (PrintformatXBRL\XBRLUsingRegistrationForm), named from the prefix plus "A1.doc", after deleting any stale
     ''' copy and ignoring a failed delete. The viewer opens it only if LoadRptInFrm left the file
     ''' there. Open errors are swallowed, so the form can show an empty viewer.
     ''' </summary>
     Private Sub afrvwdt()
         Dim tempfile As String = retailfilepath & "A1.doc"
-        If System.IO.File.Exists(Application.StartupPath & "\Temp\" & tempfile) = True Then
+        If System.IO.File.Exists(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & tempfile) = True Then
             Try
-                System.IO.File.Delete(Application.StartupPath & "\Temp\" & tempfile)
+                System.IO.File.Delete(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & tempfile)
             Catch ex As Exception
 
             End Try
@@ -374,11 +374,11 @@ Public Class frm_AcountADT
         ' The sample is read from this form's template folder.
         prints.rtfpath = rtfpath
         prints.LoadRptInFrm(samplerptname, tempfile)
-        If System.IO.File.Exists(Application.StartupPath & "\Temp\" & tempfile) = True Then
+        If System.IO.File.Exists(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & tempfile) = True Then
             Try
                 textboxEntred()
                 AxFramerControl1.SuspendLayout()
-                AxFramerControl1.Open(Application.StartupPath & "\Temp\" & tempfile)
+                AxFramerControl1.Open(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & tempfile)
                 AxFramerControl1.ResumeLayout()
                 TabControl1.SelectedTab = TabPage2
                 AxFramerControl1.Select()
