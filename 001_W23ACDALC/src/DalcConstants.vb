@@ -143,7 +143,7 @@ Friend Module DalcConstants
     Public Const cFY As String = "FYear="
     Public Const cID As String = "ID="
     Public Const cTbl_FormMGT7 As String = "FormMGT7"
-    Public Const cTbl_FormMGT7_FIIdtl As String = "FormMGT7_FIIdtl"
+    Public Const cTbl_FormMGT7_FIIdtl As String = "FIIdetailMGT7"
     Public Const cTbl_ManagingDirector As String = "DirectorMas"
     Public Const cTbl_CMP_Master As String = "CompanyMaster"
     Public Const cToGetSelectedCompanyFromValueInCompMaster20 As String = "FlagN1="

@@ -33,6 +33,8 @@ Partial Public Class Frm_ShareHolding
 
         AxWebUtil1.SheetFormatForLockUnlock(Me)
         year = strYear
+        ' The year box shows the year worked on; its change loads that year's investor rows into the sheet.
+        txtYear.Text = CStr(year)
 
         colN = GetProductConstant(GC_ShareHolding_ColumnNormal)
 

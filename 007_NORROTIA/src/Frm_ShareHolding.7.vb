@@ -188,10 +188,9 @@ Partial Public Class Frm_ShareHolding
             Me.c.DataFormMGT7_FIIdtl.Fyear = Fyear
             Me.c.DataFormMGT7_FIIdtl.Inve_Name = CStr(NullToValue(Me.WebSpreadsheet1.ActiveSheet("A" & CStr(r)).Value, ""))
             Me.c.DataFormMGT7_FIIdtl.Address = CStr(NullToValue(Me.WebSpreadsheet1.ActiveSheet("E" & CStr(r)).Value, ""))
-            ' The G cell's trimmed text is compared numerically with zero. When it is positive,
-            ' the cell is read as a date and converted to a number by DateToNumber; otherwise 0 is
-            ' stored.
-            If NullToValue(Me.WebSpreadsheet1.ActiveSheet("G" & CStr(r)).Value, "").Trim.ToUpper > 0 Then
+            ' When the G cell holds text, it is read as a date and converted to a number by
+            ' DateToNumber; otherwise 0 is stored.
+            If NullToValue(Me.WebSpreadsheet1.ActiveSheet("G" & CStr(r)).Value, "").ToString.Trim.Length > 0 Then
                 Dim dtvalue As Decimal = WebControlCS.UtilHelper.DateToNumber(CDate(Me.WebSpreadsheet1.ActiveSheet("G" & CStr(r)).Value))
                 ' The Decimal returned by DateToNumber is narrowed with CLng before it is stored.
                 Me.c.DataFormMGT7_FIIdtl.DateOfIncrop = CLng(NullToValue(dtvalue, "H"))

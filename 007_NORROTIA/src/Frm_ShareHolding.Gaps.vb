@@ -14,7 +14,15 @@ Partial Class Frm_ShareHolding
     Friend WithEvents AbsDolDateCount3wTxt As New TextBox
     Friend WithEvents AbsDolDateCount4wTxt As New TextBox
     Friend WithEvents AbsDolDateHeaderTxt As New TextBox
+    ' Before the investor rows are queued: the year worked on is the rows' year, and the rows run from 7
+    ' down to the last one holding an investor's name.
     Private Sub Add_Data_Default()
+        Fyear = year
+        Lastrow = 6
+        Dim used = WebSpreadsheet1.ActiveSheet.UsedRange
+        For r As Integer = 7 To used.Row + used.Rows.Count - 1
+            If CStr(NullToValue(WebSpreadsheet1.ActiveSheet("A" & CStr(r)).Value, "")).Trim <> "" Then Lastrow = r
+        Next
     End Sub
     Friend NotInheritable Class AxWebUtil1
         Public Shared Function SheetFormatForLockUnlock(ParamArray args() As Object) As Object
@@ -150,7 +158,22 @@ Partial Class Frm_ShareHolding
     Private STREND_CHANGEINNUMBERSHARECAP_SSHNUMBERREPORTED As Object
     Private STREND_CHANGEINNUMBERSHARECAP_SSHPERCENTCODE As Object
     Private STREND_CHANGEINNUMBERSHARECAP_SSHPERCENTCODE_EFFECTIVE As Object
+    ' The year's investor rows (FormMGT7_FIIdtl entities, table FIIdetailMGT7) go back into the grid from row 7, in the cells Add_FIIdtl reads.
     Private Sub SetSheetData()
+        If data_share Is Nothing OrElse data_share.Tables("FIIdetailMGT7") Is Nothing Then Return
+        Dim r As Integer = 7
+        For Each row As DataRow In data_share.Tables("FIIdetailMGT7").Rows
+            Dim sh = WebSpreadsheet1.ActiveSheet
+            sh("A" & CStr(r)).Value = row("Inve_Name")
+            sh("B" & CStr(r)).Value = row("Id")
+            sh("E" & CStr(r)).Value = row("Address")
+            If Val(NullToValue(row("DateOfIncrop"), 0)) > 0 Then sh("G" & CStr(r)).Value = WebControlCS.UtilHelper.NumberToDate(row("DateOfIncrop"))
+            sh("H" & CStr(r)).Value = row("CountryofIncrop")
+            sh("I" & CStr(r)).Value = row("Noofshare")
+            sh("J" & CStr(r)).Value = row("Persentofshare")
+            r += 1
+        Next
+        Lastrow = r - 1
     End Sub
     Private Sub SetWeb()
     End Sub
@@ -315,7 +338,12 @@ Partial Class Frm_ShareHolding
     End Sub
     Private Sub Updatrow()
     End Sub
-    Private User_BookID As Object
+    ' The company worked on, whose rows are read.
+    Private ReadOnly Property User_BookID As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     ''' <summary>A number; Nothing, DBNull or text that is not a number give 0.</summary>
     Private Function UtilConvertToDecimalObj(ByVal p1 As Object) As Object
         If p1 Is Nothing OrElse IsDBNull(p1) OrElse Not IsNumeric(p1) Then Return 0D
@@ -364,7 +392,12 @@ Partial Class Frm_ShareHolding
         guy(Nothing, EventArgs.Empty)
     End Sub
     Private Delegate Sub FillData_FIIDTL_BG_Call(ByVal sender As Object, ByVal e As EventArgs)
-    Private strYear As Object
+    ' The year worked on.
+    Private ReadOnly Property strYear As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
     Private tabAddInfo As Object
     ''' <summary>The sheet's toolbar; its first button is the New button that SendOption shows or hides by year.</summary>
     Private tlbar As ToolBar = NewToolbar()

@@ -24,5 +24,27 @@ Namespace EForms2
                 File.Delete(x)
             Next
         End Sub
+
+        <Fact>
+        Public Sub ShareholdingSavesItsInvestorRowsForTheYearAndShowsThemAgain()
+            Dim f As New Frm_ShareHolding
+            f.SendOption()
+            Open(f)
+            Dim sheet = Member(Of AxOWC11.AxSpreadsheet)(f, "WebSpreadsheet1").ActiveSheet
+            sheet("A7").Value = "Globe Fund"
+            sheet("H7").Value = "Mauritius"
+            sheet("G7").Value = "01-May-2010"
+            sheet("I7").Value = 1500
+            sheet("J7").Value = 15
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal("Globe Fund", Rows("SELECT Inve_Name FROM FIIdetailMGT7 WHERE Fyear = 2023").Rows(0)(0))
+            Dim again As New Frm_ShareHolding
+            again.SendOption()
+            Open(again)
+            Dim shown = Member(Of AxOWC11.AxSpreadsheet)(again, "WebSpreadsheet1").ActiveSheet
+            Assert.Equal("Globe Fund", CStr(shown("A7").Value))
+            Assert.Equal(1500.0, CDbl(shown("I7").Value))
+        End Sub
     End Class
 End Namespace
