@@ -32,7 +32,7 @@ Partial Public Class ShareAllotment_DALC : Inherits W23ACDALC.BaseDALC
     Public Sub New(ByVal compId As Integer)
         MyBase.New(compId)
         intCompId = compId
-        strCompanystring = DatabaseSetup.DBComp & compId & "\Comp.mdb"
+        strCompanystring = DatabaseSetup.DBComp & compId & ".que"
     End Sub
 
 #Region "  Get FL Integrated Software  "

@@ -83,6 +83,7 @@ Partial Public Class frm_ShareAllotment
                     result = MessageBox.Show("Share Allotment date still used.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ElseIf _GroupBLL.deletedataAllotment(CInt(__n4d7b3ef7300acf70c892d832.ItemData(__n4d7b3ef7300acf70c892d832.SelectedIndex)), vvs, objException) Then
                     result = MessageBox.Show("Share Allotment date success.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    qjr(Nothing)
                 End If
             End If
         End If

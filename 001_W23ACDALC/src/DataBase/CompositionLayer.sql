@@ -5212,3 +5212,18 @@ ALTER TABLE [ShareLedgerFolio] ADD COLUMN [CertificF] TEXT COLLATE NOCASE;
 CREATE TRIGGER [ShareLedgerFolio_ShareAuthCapitalId] AFTER INSERT ON [ShareLedgerFolio] BEGIN
   UPDATE [ShareLedgerFolio] SET [ShareAuthCapitalId] = NEW.[AuthcapialMasterId], [Distinctive] = NEW.[DistinctiveNoTo], [CertificF] = NEW.[CertificNo] WHERE [Id] = NEW.[Id];
 END;
+-- Registers (share allotment delete): the delete removes a class's allotments through ShareAllotment (one row
+-- per saved allotment, Share_Allotment) and ShareAllotment_recd (one row per saved board meeting, SBMeet), ShareCategoryId
+-- being the share class; each row is kept with the one the save writes and its delete removes that one.
+CREATE TRIGGER [Share_Allotment_ShareAllotment] AFTER INSERT ON [Share_Allotment] BEGIN
+  INSERT INTO [ShareAllotment] ([id], [ShareCategoryId]) VALUES (NEW.[Id], NEW.[AuthcapialMasterId]);
+END;
+CREATE TRIGGER [ShareAllotment_Share_Allotment] AFTER DELETE ON [ShareAllotment] BEGIN
+  DELETE FROM [Share_Allotment] WHERE [Id] = OLD.[id];
+END;
+CREATE TRIGGER [SBMeet_ShareAllotment_recd] AFTER INSERT ON [SBMeet] BEGIN
+  INSERT INTO [ShareAllotment_recd] ([id], [ShareCategoryId]) VALUES (NEW.[Id], NEW.[AuthcapialMasterId]);
+END;
+CREATE TRIGGER [ShareAllotment_recd_SBMeet] AFTER DELETE ON [ShareAllotment_recd] BEGIN
+  DELETE FROM [SBMeet] WHERE [Id] = OLD.[id];
+END;

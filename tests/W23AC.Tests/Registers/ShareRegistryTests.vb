@@ -168,6 +168,11 @@ Namespace Registers
             Assert.Equal(0, applicants.Rows.Count)
             Dim allotted = Member(Of DataGridView)(frm, "__ndffc5883aeb580c84ea339b2").Rows.Cast(Of DataGridViewRow).Single()
             Assert.Equal({"R Sharma", "100"}, {CStr(allotted.Cells(2).Value), CStr(allotted.Cells(4).Value)})
+            ' Delete removes the class's allotments and meeting; the applicant is listed again as not allotted.
+            Member(Of Button)(frm, "btndelete").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM Share_Allotment").Rows.Count + Rows("SELECT * FROM SBMeet").Rows.Count)
+            Assert.Equal("R Sharma", CStr(applicants.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value))
         End Sub
 
         <Fact>
