@@ -17,9 +17,8 @@ Partial Public Class ShareAllotment_DALC : Inherits W23ACDALC.BaseDALC
     ''' </summary>
     Private hshTableFields As Dictionary(Of String, String)
     ''' <summary>
-    ''' Path of the company's Access file, built from DatabaseSetup.DBComp, the company id and
-    ''' "\Comp.mdb". For example, company id 7 gives DBComp followed by "7\Comp.mdb". Every ConClass
-    ''' opened in this class points at this one file.
+    ''' The company database's connection name, as BaseDALC registers it: DatabaseSetup.DBComp, the
+    ''' company id and ".que". Every ConClass opened in this class points at this one file.
     ''' </summary>
     Private strCompanystring As String
     ''' <summary>

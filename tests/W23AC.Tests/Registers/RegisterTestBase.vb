@@ -41,14 +41,17 @@ Namespace Registers
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For
                 If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing AndAlso Not TypeOf f Is frm_wait Then
-                    Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
+                    If m_Seen.Add(f) Then Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub
 
         Protected ReadOnly Messages As New List(Of String)
+        ' Each form is recorded once, though a message box still closing is met again on the next tick.
+        Private ReadOnly m_Seen As New HashSet(Of Form)
 
         Private Shared Function AllTexts(ByVal c As Control) As IEnumerable(Of String)
             Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x.Text}.Concat(AllTexts(x)))
