@@ -2,7 +2,7 @@ Partial Class Frm_Transdetails
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, BackgroundWorker1.DoWork
+    Private Sub InitializeComponent()
         Dim CBalloonToolTip1 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim CBalloonToolTip2 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()
         Dim CBalloonToolTip3 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip()

@@ -123,5 +123,9 @@ Partial Class Frm_Transdetails
         If text Is Nothing OrElse IsDBNull(text) Then Return ""
         Return CStr(text).Replace("'", "''")
     End Function
+    ''' <summary>The load worker Load starts fills the lists (Loaddata) on the form's thread.</summary>
+    Private Sub BgvWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BgvWorker.DoWork
+        Me.Invoke(New MethodInvoker(AddressOf Loaddata))
+    End Sub
     Private Delegate Sub crpt_str(ByVal sender As Object, ByVal e As System.EventArgs)
 End Class

@@ -5227,3 +5227,9 @@ END;
 CREATE TRIGGER [ShareAllotment_recd_SBMeet] AFTER DELETE ON [ShareAllotment_recd] BEGIN
   DELETE FROM [SBMeet] WHERE [Id] = OLD.[id];
 END;
+-- Registers (transfer of shares): the transfer list reads the saved transfers (TransofShare) in tblApplicantTransaction:
+-- one row per transfer with the transferor applicant, his name, the member and the transfer's id as code.
+CREATE TRIGGER [TransofShare_tblApplicantTransaction] AFTER INSERT ON [TransofShare] BEGIN
+  INSERT INTO [tblApplicantTransaction] ([ApplicantMasterId], [Applicantname], [Member], [code])
+  SELECT NEW.[ApplicationMasterId], (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]), NEW.[MemberId], NEW.[Id];
+END;

@@ -194,9 +194,19 @@ Namespace Registers
             ' With no transfer yet, the launcher opens the transfer details screen.
             Dim details = Open(New Frm_Transdetails)
             details.Sendoption(0, 1)
+            Dim count As Integer = details.Controls.Count
             details.Show()
             Pump()
             Assert.True(details.Visible)
+            ' Load's worker fills the lists once (Loaddata); the form is not built again.
+            Dim sts = Member(Of WebCombo)(details, "Cmb_sts")
+            For i As Integer = 1 To 40
+                Pump()
+                If sts.Items.Count > 0 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal({"---Select---"}, sts.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(count, details.Controls.Count)
             SaveShareClass("Equity A")
             Dim frm = Open(New fmAdddetail)
             frm.Show()
