@@ -5,11 +5,29 @@ Partial Class Frm_Transdetails
     Friend Sub ApplyCultureSettings(ByVal arg1 As Object)
     End Sub
     Friend NotInheritable Class BaseCls
-        Public Const GlobalValue As String = ""
+        Public Const GlobalValue As Integer = 0
     End Class
     Friend Sub ClearFields()
     End Sub
+    ''' <summary>The holders (the company's ledger folios: the folio's id, its applicant's id) in the transferor list
+    ''' cmbAppNo, and the applicants (id twice) in the transferee list cmbtransfreename, as the save reads them.</summary>
     Friend Sub cmb_load_checkpdetails()
+        Dim q As New Dictionary(Of String, String) From {{"f", "SELECT f.Id, f.FolioNo, f.ApplicantMasterId, p.FirstApplicantName FROM ShareLedgerFolio f LEFT JOIN ApplicantMaster p ON p.Id = f.ApplicantMasterId WHERE f.Delflag = 0"}, {"a", "SELECT Id, FirstApplicantName FROM ApplicantMaster WHERE IFNULL(DelFlag, 0) = 0"}}
+        Dim ds As DataSet = New W23ACDALC.BaseDALC(lngcmpcd).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
+        For Each c As WebControl.WebCombo In {cmbAppNo, cmbtransfreename}
+            c.Items.Clear() : c.ItemData.Clear() : c.ItemData1.Clear()
+        Next
+        If ds Is Nothing OrElse ds.Tables("f") Is Nothing OrElse ds.Tables("a") Is Nothing Then Exit Sub
+        For Each r As DataRow In ds.Tables("f").Rows
+            cmbAppNo.Items.Add(CStr(NullToValue(r("FolioNo"), "")) & " - " & CStr(NullToValue(r("FirstApplicantName"), "")))
+            cmbAppNo.ItemData.Add(r("Id"))
+            cmbAppNo.ItemData1.Add(NullToValue(r("ApplicantMasterId"), 0))
+        Next
+        For Each r As DataRow In ds.Tables("a").Rows
+            cmbtransfreename.Items.Add(CStr(NullToValue(r("FirstApplicantName"), "")))
+            cmbtransfreename.ItemData.Add(r("Id"))
+            cmbtransfreename.ItemData1.Add(r("Id"))
+        Next
     End Sub
     Friend NotInheritable Class [CONST]
         Public Const NULLVAL As Double = 0
@@ -38,16 +56,16 @@ Partial Class Frm_Transdetails
         Public Const Noofsharehled As String = "Noofsharehled"
         Public Const Noofshre As String = "Noofshre"
         Public Const Nooftrasnshareheld As String = "Nooftrasnshareheld"
-        Public Const NullDefault As String = ""
-        Public Const NullDefault1 As String = ""
-        Public Const NullDefault2 As String = ""
+        Public Const NullDefault As String = "0"
+        Public Const NullDefault1 As String = "0"
+        Public Const NullDefault2 As String = "0"
         Public Const TblAllot As String = "TblAllot"
         Public Const TramsofrCate As String = "TramsofrCate"
         Public Const TransMode As String = "TransMode"
         Public Const TransType As String = "TransType"
         Public Const TransfrMem As String = "TransfrMem"
         Public Const Valueheld As String = "Valueheld"
-        Public Const datestring As String = ""
+        Public Const datestring As String = "yyyy-MM-dd"
         Public Const reasonF As String = "reasonF"
         Public Const reasonT As String = "reasonT"
         Public Const suresave As String = ""
@@ -74,7 +92,12 @@ Partial Class Frm_Transdetails
     End Sub
     Friend NotInheritable Class LangMsg
         Public Const CompanyName As String = ""
-        Public Const LoginUser As String = ""
+        ' The save passes it where the company id goes: the company worked on.
+        Public Shared ReadOnly Property LoginUser As Integer
+            Get
+                Return gCompanyID
+            End Get
+        End Property
     End Class
     ' Every BLL call passes lngcmpcd where the company id goes: the company worked on.
     Friend ReadOnly Property lngcmpcd As Integer

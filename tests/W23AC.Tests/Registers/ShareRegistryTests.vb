@@ -233,6 +233,22 @@ Namespace Registers
             Next
             combo.SelectedIndex = combo.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) CLng(x) = classId)
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+            ' A transfer from the holder's folio, saved from the details screen, is listed by the launcher's read.
+            details = Open(New Frm_Transdetails)
+            details.Sendoption(0, 1)
+            details.Show()
+            Dim holders = Member(Of WebCombo)(details, "cmbAppNo")
+            For i As Integer = 1 To 40
+                Pump()
+                If holders.Items.Count > 0 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            holders.SelectedIndex = 0
+            Member(Of WebCombo)(details, "cmbtransfreename").SelectedIndex = 0
+            Member(Of WebTextBox)(details, "txtNOsharetransfrm").Text = "10"
+            Member(Of Button)(details, "btnSave").PerformClick()
+            Pump()
+            Assert.Equal("S Menon", CStr(New W23ACBLL.Transfershare_BLL().Getformdata(1).Tables("Applicantmasterid").Rows.Cast(Of DataRow).Single()("Applicantname")))
         End Sub
         <Fact>
         Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
