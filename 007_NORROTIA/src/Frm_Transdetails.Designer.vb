@@ -1501,6 +1501,41 @@ Partial Class Frm_Transdetails
         Me.Controls.Add(Me.TxtTranName2)
         Me.TxtTranName3 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TxtTranName3)
+        '
+        'The transfer's entry: transferor's folio, date of transfer, number of shares, transferee
+        '
+        Me.lblAppNo = New System.Windows.Forms.Label()
+        Me.lblAppNo.Location = New System.Drawing.Point(440, 340)
+        Me.lblAppNo.Size = New System.Drawing.Size(150, 21)
+        Me.lblAppNo.Text = "Transferor (folio)"
+        Me.Controls.Add(Me.lblAppNo)
+        Me.cmbAppNo.Location = New System.Drawing.Point(580, 340)
+        Me.cmbAppNo.Size = New System.Drawing.Size(200, 21)
+        Me.cmbAppNo.TabIndex = 101
+        Me.lbltransDate = New System.Windows.Forms.Label()
+        Me.lbltransDate.Location = New System.Drawing.Point(440, 370)
+        Me.lbltransDate.Size = New System.Drawing.Size(150, 21)
+        Me.lbltransDate.Text = "Date of transfer"
+        Me.Controls.Add(Me.lbltransDate)
+        Me.dtptransDate.Location = New System.Drawing.Point(580, 370)
+        Me.dtptransDate.Size = New System.Drawing.Size(200, 20)
+        Me.dtptransDate.TabIndex = 102
+        Me.lblNOsharetransfrm = New System.Windows.Forms.Label()
+        Me.lblNOsharetransfrm.Location = New System.Drawing.Point(440, 400)
+        Me.lblNOsharetransfrm.Size = New System.Drawing.Size(150, 21)
+        Me.lblNOsharetransfrm.Text = "No. of shares transferred"
+        Me.Controls.Add(Me.lblNOsharetransfrm)
+        Me.txtNOsharetransfrm.Location = New System.Drawing.Point(580, 400)
+        Me.txtNOsharetransfrm.Size = New System.Drawing.Size(200, 20)
+        Me.txtNOsharetransfrm.TabIndex = 103
+        Me.lbltransfreename = New System.Windows.Forms.Label()
+        Me.lbltransfreename.Location = New System.Drawing.Point(440, 430)
+        Me.lbltransfreename.Size = New System.Drawing.Size(150, 21)
+        Me.lbltransfreename.Text = "Transferee"
+        Me.Controls.Add(Me.lbltransfreename)
+        Me.cmbtransfreename.Location = New System.Drawing.Point(580, 430)
+        Me.cmbtransfreename.Size = New System.Drawing.Size(200, 21)
+        Me.cmbtransfreename.TabIndex = 104
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1609,6 +1644,10 @@ Partial Class Frm_Transdetails
     Friend WithEvents rbtn_j As WebControl.WebCheckBox
     Friend WithEvents cmbtransfreecate As WebControl.WebCombo
     Friend WithEvents cmbtransfreename As WebControl.WebCombo
+    Friend WithEvents lblAppNo As System.Windows.Forms.Label
+    Friend WithEvents lbltransDate As System.Windows.Forms.Label
+    Friend WithEvents lblNOsharetransfrm As System.Windows.Forms.Label
+    Friend WithEvents lbltransfreename As System.Windows.Forms.Label
     Friend WithEvents cmbTrans As WebControl.WebCombo
     Friend WithEvents TxtTranName1 As WebControl.WebTextBox
     Friend WithEvents TxtTranName2 As WebControl.WebTextBox

@@ -243,6 +243,7 @@ Namespace Registers
                 If holders.Items.Count > 0 Then Exit For
                 Threading.Thread.Sleep(50)
             Next
+            Assert.True(holders.Visible AndAlso holders.Left > 0 AndAlso holders.Top > 0)
             holders.SelectedIndex = 0
             Member(Of WebCombo)(details, "cmbtransfreename").SelectedIndex = 0
             Member(Of WebTextBox)(details, "txtNOsharetransfrm").Text = "10"
