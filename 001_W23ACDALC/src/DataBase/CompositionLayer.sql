@@ -5239,3 +5239,24 @@ CREATE VIEW [tblMgtdtl] AS SELECT [id] AS [formID], [display_name] AS [shortname
 -- Form 23's signatory list (XMLData66_DALC.GetData runs "ScheduleData"): the auditors saved in the
 -- auditor master, each with its id as the item value the form saves and finds again.
 CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id] FROM [AuditorMaster];
+-- Registers (share allotment delete): the delete removes a class's allotments through ShareAllotment (one row
+-- per saved allotment, Share_Allotment) and ShareAllotment_recd (one row per saved board meeting, SBMeet), ShareCategoryId
+-- being the share class; each row is kept with the one the save writes and its delete removes that one.
+CREATE TRIGGER [Share_Allotment_ShareAllotment] AFTER INSERT ON [Share_Allotment] BEGIN
+  INSERT INTO [ShareAllotment] ([id], [ShareCategoryId]) VALUES (NEW.[Id], NEW.[AuthcapialMasterId]);
+END;
+CREATE TRIGGER [ShareAllotment_Share_Allotment] AFTER DELETE ON [ShareAllotment] BEGIN
+  DELETE FROM [Share_Allotment] WHERE [Id] = OLD.[id];
+END;
+CREATE TRIGGER [SBMeet_ShareAllotment_recd] AFTER INSERT ON [SBMeet] BEGIN
+  INSERT INTO [ShareAllotment_recd] ([id], [ShareCategoryId]) VALUES (NEW.[Id], NEW.[AuthcapialMasterId]);
+END;
+CREATE TRIGGER [ShareAllotment_recd_SBMeet] AFTER DELETE ON [ShareAllotment_recd] BEGIN
+  DELETE FROM [SBMeet] WHERE [Id] = OLD.[id];
+END;
+-- Registers (transfer of shares): the transfer list reads the saved transfers (TransofShare) in tblApplicantTransaction:
+-- one row per transfer with the transferor applicant, his name, the member and the transfer's id as code.
+CREATE TRIGGER [TransofShare_tblApplicantTransaction] AFTER INSERT ON [TransofShare] BEGIN
+  INSERT INTO [tblApplicantTransaction] ([ApplicantMasterId], [Applicantname], [Member], [code])
+  SELECT NEW.[ApplicationMasterId], (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]), NEW.[MemberId], NEW.[Id];
+END;

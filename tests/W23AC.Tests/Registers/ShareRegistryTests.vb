@@ -168,6 +168,11 @@ Namespace Registers
             Assert.Equal(0, applicants.Rows.Count)
             Dim allotted = Member(Of DataGridView)(frm, "__ndffc5883aeb580c84ea339b2").Rows.Cast(Of DataGridViewRow).Single()
             Assert.Equal({"R Sharma", "100"}, {CStr(allotted.Cells(2).Value), CStr(allotted.Cells(4).Value)})
+            ' Delete removes the class's allotments and meeting; the applicant is listed again as not allotted.
+            Member(Of Button)(frm, "btndelete").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM Share_Allotment").Rows.Count + Rows("SELECT * FROM SBMeet").Rows.Count)
+            Assert.Equal("R Sharma", CStr(applicants.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value))
         End Sub
 
         <Fact>
@@ -189,9 +194,19 @@ Namespace Registers
             ' With no transfer yet, the launcher opens the transfer details screen.
             Dim details = Open(New Frm_Transdetails)
             details.Sendoption(0, 1)
+            Dim count As Integer = details.Controls.Count
             details.Show()
             Pump()
             Assert.True(details.Visible)
+            ' Load's worker fills the lists once (Loaddata); the form is not built again.
+            Dim sts = Member(Of WebCombo)(details, "Cmb_sts")
+            For i As Integer = 1 To 40
+                Pump()
+                If sts.Items.Count > 0 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal({"---Select---"}, sts.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+            Assert.Equal(count, details.Controls.Count)
             SaveShareClass("Equity A")
             Dim frm = Open(New fmAdddetail)
             frm.Show()
@@ -218,6 +233,23 @@ Namespace Registers
             Next
             combo.SelectedIndex = combo.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) CLng(x) = classId)
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+            ' A transfer from the holder's folio, saved from the details screen, is listed by the launcher's read.
+            details = Open(New Frm_Transdetails)
+            details.Sendoption(0, 1)
+            details.Show()
+            Dim holders = Member(Of WebCombo)(details, "cmbAppNo")
+            For i As Integer = 1 To 40
+                Pump()
+                If holders.Items.Count > 0 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.True(holders.Visible AndAlso holders.Left > 0 AndAlso holders.Top > 0)
+            holders.SelectedIndex = 0
+            Member(Of WebCombo)(details, "cmbtransfreename").SelectedIndex = 0
+            Member(Of WebTextBox)(details, "txtNOsharetransfrm").Text = "10"
+            Member(Of Button)(details, "btnSave").PerformClick()
+            Pump()
+            Assert.Equal("S Menon", CStr(New W23ACBLL.Transfershare_BLL().Getformdata(1).Tables("Applicantmasterid").Rows.Cast(Of DataRow).Single()("Applicantname")))
         End Sub
         <Fact>
         Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
