@@ -294,6 +294,10 @@ Public Class XMLData_DALC
             If _objOleDbConClass.Open() Then
 
                 objOleDbCommand = New OleDbCommand
+                ' The rows saved on the 23ACA screen for the year, under the name the XML writer reads.
+                objOleDbCommand.Parameters.Add(New OleDbParameter("FYear", FYear))
+                _SelectColNames.Add("select * from [Form23ACA] where Fyear = ?")
+                _FilterColNames.Add("Form23ACA")
 
 
                 _intFirst = _SelectColNames.Add("select * from [tblComp]  ")

@@ -117,6 +117,9 @@ Public Class XmlStructureMas_DALC
                 ' MasterDetail_23AC_2015 ". The value is not checked, so 0 produces
                 ' MasterDetail_23AC_0. If the query for such a name throws, the Catch leaves the
                 ' empty DataSet to be returned.
+                ' The 23ACA XML layout, under the name the XML writer reads.
+                arrtbl.Add("select * from xmlstructure_mas")
+                arrcol.Add("xmlstructure_mas")
                 arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_23AC_" & Fyear & " ")
 
                 ' The name XMLStructureMas_23AC is the same one the fixed-table method uses, so

@@ -22,7 +22,7 @@ Partial Public Class XmlStructureMas_BLL
     Private messageResult As DialogResult
 
     ''' <summary>
-    ''' Returns the designation tables plus a copy of TempData_revAC from the Form23ACA set for
+    ''' Returns the designation tables plus a copy of xmlstructure_mas from the Form23ACA set for
     ''' Fyear. Fyear reaches the remote call unchanged and is not range-checked here. If the
     ''' first remote call throws before ds is reassigned, the empty set created on the next line
     ''' is what comes back.
@@ -50,11 +50,11 @@ Partial Public Class XmlStructureMas_BLL
                 ' returns Nothing when no table has that name, so an absent form table is
                 ' silently skipped and the caller gets only the designation tables.
                 If dset_Form23A IsNot Nothing Then
-                    If dset_Form23A.Tables("TempData_revAC") IsNot Nothing Then
+                    If dset_Form23A.Tables("xmlstructure_mas") IsNot Nothing Then
                         ' Copy duplicates schema and rows into a table that belongs to no
                         ' DataSet. Adding the original instead would throw ArgumentException,
                         ' because a DataTable can belong to only one DataSet at a time.
-                        Dim newBtableForm20 As DataTable = dset_Form23A.Tables("TempData_revAC").Copy
+                        Dim newBtableForm20 As DataTable = dset_Form23A.Tables("xmlstructure_mas").Copy
                         ' Marks the copied rows Unchanged, so HasChanges or GetChanges on the
                         ' returned set later report only edits the caller makes.
                         newBtableForm20.AcceptChanges()

@@ -5182,3 +5182,24 @@ CREATE VIEW [vShareLedgerFolioUpdatedTrsName] AS SELECT *, 0 AS [DATATYPE], 0 AS
 -- Registers (share allotment): the allotment list reads the board meetings the allotment saves (SBMeet)
 -- as BoardMeetingFolio: id as MB1ID, share class as MB1SHTY, shares allotted as MB1NOSH, their nominal amount as MB1AMT.
 CREATE VIEW [BoardMeetingFolio] AS SELECT s.*, s.[Id] AS [MB1ID], s.[AuthcapialMasterId] AS [MB1SHTY], s.[ActualShrAllot] AS [MB1NOSH], s.[ActualShrAllot] * IFNULL(a.[Nomvaluepershr], 0) AS [MB1AMT] FROM [SBMeet] s LEFT JOIN [AuthCapitalMaster] a ON a.[Id] = s.[AuthcapialMasterId] WHERE s.[Delflag]=0;
+-- XmlImport
+-- The Form 23ACA XML layout that cls_Generatexml_Form23ACA walks in table order: XML_DATA_TYPE 1 opens an
+-- element, 2 closes it, 3 writes it with its value; XML_DATA_TYPE_SUB 2 takes the value from the row of the
+-- table XMLSTRDEC_BASIS_AY that XMLSTRBOOL selects, as a number (XMLSTRDEC_NAVRATION_ROW 1) or as text (2).
+-- One GenXML23ACA element for each of the first five rows saved on the 23ACA screen, its values under the
+-- screen's column names.
+CREATE TABLE [xmlstructure_mas] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [XML_ELE_NAME] TEXT COLLATE NOCASE, [XML_DATA_TYPE] INT DEFAULT 0, [HAS_ATTR] INT DEFAULT 0, [XML_ATTR] TEXT COLLATE NOCASE, [XML_DATA_TYPE_SUB] INT DEFAULT 0, [XMLSTRBOOL] TEXT COLLATE NOCASE, [XMLSTRDEC_BASIS_AY] TEXT COLLATE NOCASE, [XMLSTRDEC_NAVRATION_ROW] INT DEFAULT 0, [XMLSTRDEC_NAVRATION_COL] INT DEFAULT 0);
+INSERT INTO [xmlstructure_mas] ([XML_ELE_NAME], [XML_DATA_TYPE]) VALUES ('Form23ACA', 1);
+INSERT INTO [xmlstructure_mas] ([XML_ELE_NAME], [XML_DATA_TYPE], [XML_DATA_TYPE_SUB], [XMLSTRBOOL], [XMLSTRDEC_BASIS_AY], [XMLSTRDEC_NAVRATION_ROW])
+  WITH n(SrNo) AS (VALUES (1), (2), (3), (4), (5)),
+  c(Seq, Name, Kind, Fmt) AS (VALUES (0, 'GenXML23ACA', 1, 0), (1, 'ProductCode', 3, 2), (2, 'Pro_Cat_Desc', 3, 2), (3, 'Turnover_Pro_service_Cat', 3, 1),
+    (4, 'Hghst_Trnovr_Pro_Srvc_Code', 3, 2), (5, 'Desc_Pro_Srvice', 3, 2), (6, 'Trnovr_Hghst_Contributing_Pro_Srvc', 3, 1), (7, 'GenXML23ACA', 2, 0))
+  SELECT Name, Kind, CASE Kind WHEN 3 THEN 2 ELSE 0 END, CASE Kind WHEN 3 THEN 'SrNo = ' || SrNo || ' AND GR_ID = ''' || Name || '''' END, CASE Kind WHEN 3 THEN 'Form23ACA' END, Fmt FROM n, c ORDER BY SrNo, Seq;
+INSERT INTO [xmlstructure_mas] ([XML_ELE_NAME], [XML_DATA_TYPE]) VALUES ('Form23ACA', 2);
+-- The 23ACA screen's saved rows as the XML writer reads them (Form23ACA: GR_ID names the value, FY_CUR holds
+-- it), SrNo numbering a year's rows in the order they were saved.
+CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [GenXML23ACA] h WHERE h.[Fyear] = g.[Fyear] AND h.[Id] <= g.[Id]) AS [SrNo], c.[GR_ID] AS [GR_ID],
+  CAST(CASE c.[GR_ID] WHEN 'ProductCode' THEN g.[ProductCode] WHEN 'Pro_Cat_Desc' THEN g.[Pro_Cat_Desc] WHEN 'Turnover_Pro_service_Cat' THEN IFNULL(g.[Turnover_Pro_service_Cat], 0)
+    WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
+  FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
+    UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;

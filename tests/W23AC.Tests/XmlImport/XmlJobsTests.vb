@@ -123,6 +123,44 @@ Namespace XmlImport
             Assert.Equal("84713010", grid.Rows(0).Cells(5).Value)
         End Sub
 
+        <Fact>
+        Public Sub Form23ACAXmlHoldsTheRowsSavedOnItsScreen()
+            Exec("INSERT INTO ProductService_Master (ProductServiceCode, ProductServiceDesc) VALUES ('8471', 'Computers')")
+            ' As M6:74 opens it, past its ChkValue check.
+            Dim frm As New frm_GenerateXML23ACA
+            m_UnderTest.Add(frm)
+            frm.SendOption()
+            frm.Show()
+            Pump()
+            Dim grid = Field(Of DataGridView)(frm, "gdv_23ACA")
+            Dim r As Integer = grid.Rows.Add()
+            grid.Rows(r).Cells(0).Value = "8471"
+            grid.Rows(r).Cells(2).Value = "1500"
+            grid.Rows(r).Cells(3).Value = "84713010"
+            grid.Rows(r).Cells(4).Value = "Laptops"
+            grid.Rows(r).Cells(5).Value = "100"
+            Field(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Dim folder As String = Path.Combine(Application.StartupPath, "Excel_Files")
+            Directory.CreateDirectory(folder)
+            Dim before = Directory.GetFiles(folder)
+            Field(Of Button)(frm, "btn_gen_PDF").PerformClick()
+            Pump(500)
+            Dim made = Directory.GetFiles(folder).Except(before).ToList()
+            For Each f As Form In Application.OpenForms.OfType(Of frm_ViewSummary)().ToList()
+                f.Close()
+            Next
+            Assert.True(made.Count = 1, String.Join("|", m_Messages) & Rows("SELECT * FROM GenXML23ACA").Rows.Count)
+            Dim xml As String = File.ReadAllText(made(0))
+            File.Delete(made(0))
+            Dim item = Global.System.Xml.Linq.XDocument.Parse(xml).Root.Elements("GenXML23ACA").First()
+            Assert.Equal("8471", item.Element("ProductCode").Value)
+            Assert.Equal("Computers", item.Element("Pro_Cat_Desc").Value)
+            Assert.Equal("1500", item.Element("Turnover_Pro_service_Cat").Value)
+            Assert.Equal("84713010", item.Element("Hghst_Trnovr_Pro_Srvc_Code").Value)
+            Assert.Equal("Laptops", item.Element("Desc_Pro_Srvice").Value)
+        End Sub
+
         ' A file of this folder (fixtures ship beside the tests, not with the program).
         Private Shared Function Fixture(ByVal name As String) As String
             Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
