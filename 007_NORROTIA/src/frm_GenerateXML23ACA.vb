@@ -138,7 +138,7 @@ Public Class frm_GenerateXML23ACA
         cmbcolumn_cd.Items.Clear()
         cmbcolumn_dsc.Items.Clear()
 
-        flag_InUpdation = False
+        flag_InUpdation = True
 
         ' A single-space entry goes first in each list so that a row can hold a blank choice
         ' without raising a DataError.
@@ -155,31 +155,31 @@ Public Class frm_GenerateXML23ACA
         Dim drSrviceRows As DataRow
 
         If dsProduct IsNot Nothing Then
-            If dsProduct.Tables("XMLST_PRO_CD") IsNot Nothing Then
+            If dsProduct.Tables(XmlStructureMas_BLL.Table) IsNot Nothing Then
 
                 ' Codes are added in the table's own order, while descriptions below are sorted by
-                ' PRO_CD ascending. The two lists are filled independently.
-                For Each drProductRows In dsProduct.Tables("XMLST_PRO_CD").Rows
-                    cmbcolumn_cd.Items.Add(msMakestr.Math(drProductRows("PRO_CD")).Trim)
+                ' code ascending. The two lists are filled independently.
+                For Each drProductRows In dsProduct.Tables(XmlStructureMas_BLL.Table).Rows
+                    cmbcolumn_cd.Items.Add(msMakestr.Math(drProductRows(XmlStructureMas_BLL.reference_tag)).Trim)
                 Next
 
             End If
         End If
 
         If dsProduct IsNot Nothing Then
-            If dsProduct.Tables("XMLST_PRO_CD") IsNot Nothing Then
+            If dsProduct.Tables(XmlStructureMas_BLL.Table) IsNot Nothing Then
                 Dim idx_product_desc As Integer
-                Dim drProductRowsx() As DataRow = dsProduct.Tables("XMLST_PRO_CD").Select("", "PRO_CD ASC")
+                Dim drProductRowsx() As DataRow = dsProduct.Tables(XmlStructureMas_BLL.Table).Select("", XmlStructureMas_BLL.reference_tag & " ASC")
 
                 For idx_product_desc = 0 To drProductRowsx.Length - 1
                     drSrviceRows = drProductRowsx(idx_product_desc)
                     Dim newRowPos As Integer
-                    newRowPos = cmbcolumn_dsc.Items.Add(msMakestr.Math(drSrviceRows("PRO_DESC")).Trim)
+                    newRowPos = cmbcolumn_dsc.Items.Add(msMakestr.Math(drSrviceRows(XmlStructureMas_BLL.Product_Desc)).Trim)
                 Next
             End If
         End If
 
-        flag_InUpdation = True
+        flag_InUpdation = False
 
     End Sub
 #End Region
@@ -563,12 +563,12 @@ Public Class frm_GenerateXML23ACA
     Private Function get_ProdutName(ByVal itemID As String) As String
         Dim prduct_or_service_name As String = ""
         If dsProduct IsNot Nothing Then
-            If dsProduct.Tables("XMLST_PRO_CD") IsNot Nothing Then
+            If dsProduct.Tables(XmlStructureMas_BLL.Table) IsNot Nothing Then
                 ' Single quotes are doubled so the value cannot break the Select filter
                 ' expression. An unknown code returns "".
-                Dim drProductRowsx() As DataRow = dsProduct.Tables("XMLST_PRO_CD").Select(" PRO_CD = '" & itemID.Trim.Replace("'", "''") & "' ")
+                Dim drProductRowsx() As DataRow = dsProduct.Tables(XmlStructureMas_BLL.Table).Select(XmlStructureMas_BLL.reference_tag & " = '" & itemID.Trim.Replace("'", "''") & "' ")
                 If drProductRowsx.Length > 0 Then
-                    prduct_or_service_name = msMakestr.Math(drProductRowsx(0).Item("PRO_DESC"))
+                    prduct_or_service_name = msMakestr.Math(drProductRowsx(0).Item(XmlStructureMas_BLL.Product_Desc))
                 End If
             End If
         End If
@@ -578,12 +578,12 @@ Public Class frm_GenerateXML23ACA
     Private Function get_ServiceName(ByVal itemcode As String) As String
         Dim prduct_or_service_Disc As String = ""
         If dsProduct IsNot Nothing Then
-            If dsProduct.Tables("XMLST_PRO_CD") IsNot Nothing Then
-                ' Matches rows on SER_CD and returns the first match's PRO_CD, or "" when nothing
+            If dsProduct.Tables(XmlStructureMas_BLL.Table) IsNot Nothing Then
+                ' Matches rows on the description and returns the first match's code, or "" when nothing
                 ' matches or the master list is missing.
-                Dim drProductRowsx() As DataRow = dsProduct.Tables("XMLST_PRO_CD").Select(" SER_CD = '" & itemcode.Trim.Replace("'", "''") & "' ")
+                Dim drProductRowsx() As DataRow = dsProduct.Tables(XmlStructureMas_BLL.Table).Select(XmlStructureMas_BLL.Product_Desc & " = '" & itemcode.Trim.Replace("'", "''") & "' ")
                 If drProductRowsx.Length > 0 Then
-                    prduct_or_service_Disc = msMakestr.Math(drProductRowsx(0).Item("PRO_CD"))
+                    prduct_or_service_Disc = msMakestr.Math(drProductRowsx(0).Item(XmlStructureMas_BLL.reference_tag))
                 End If
             End If
         End If

@@ -126,7 +126,7 @@ Namespace XmlImport
         <Fact>
         Public Sub Form23ACAXmlHoldsTheRowsSavedOnItsScreen()
             Exec("INSERT INTO ProductService_Master (ProductServiceCode, ProductServiceDesc) VALUES ('8471', 'Computers')")
-            ' As M6:74 opens it, past its ChkValue check.
+            ' As its menu item (M6:74) opens it past ChkValue (XmlMenusOpenTheirScreensForTheCompanyAndYear).
             Dim frm As New frm_GenerateXML23ACA
             m_UnderTest.Add(frm)
             frm.SendOption()
@@ -137,7 +137,6 @@ Namespace XmlImport
             grid.Rows(r).Cells(0).Value = "8471"
             grid.Rows(r).Cells(2).Value = "1500"
             grid.Rows(r).Cells(3).Value = "84713010"
-            grid.Rows(r).Cells(4).Value = "Laptops"
             grid.Rows(r).Cells(5).Value = "100"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(500)
@@ -150,7 +149,7 @@ Namespace XmlImport
             For Each f As Form In Application.OpenForms.OfType(Of frm_ViewSummary)().ToList()
                 f.Close()
             Next
-            Assert.True(made.Count = 1, String.Join("|", m_Messages) & Rows("SELECT * FROM GenXML23ACA").Rows.Count)
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml As String = File.ReadAllText(made(0))
             File.Delete(made(0))
             Dim item = Global.System.Xml.Linq.XDocument.Parse(xml).Root.Elements("GenXML23ACA").First()
@@ -158,7 +157,7 @@ Namespace XmlImport
             Assert.Equal("Computers", item.Element("Pro_Cat_Desc").Value)
             Assert.Equal("1500", item.Element("Turnover_Pro_service_Cat").Value)
             Assert.Equal("84713010", item.Element("Hghst_Trnovr_Pro_Srvc_Code").Value)
-            Assert.Equal("Laptops", item.Element("Desc_Pro_Srvice").Value)
+            Assert.Equal("100", item.Element("Trnovr_Hghst_Contributing_Pro_Srvc").Value)
         End Sub
 
         ' A file of this folder (fixtures ship beside the tests, not with the program).
