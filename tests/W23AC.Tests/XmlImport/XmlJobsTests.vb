@@ -126,7 +126,11 @@ Namespace XmlImport
         <Fact>
         Public Sub Form23ACAXmlHoldsTheRowsSavedOnItsScreen()
             Exec("INSERT INTO ProductService_Master (ProductServiceCode, ProductServiceDesc) VALUES ('8471', 'Computers')")
-            ' As its menu item (M6:74) opens it past ChkValue (XmlMenusOpenTheirScreensForTheCompanyAndYear).
+            ' As its menu item (M6:74) opens it past ChkValue (XmlMenusOpenTheirScreensForTheCompanyAndYear);
+            ' the summary opens in the main window (not shown).
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
             Dim frm As New frm_GenerateXML23ACA
             m_UnderTest.Add(frm)
             frm.SendOption()
