@@ -76,33 +76,33 @@ Public Class ListTransferdetail
         ResultBrasatiaException = Nothing
     End Sub
     ''' <summary>
-    ''' Each dropdown row holds Jvoucher as its text and the holder name as its second column;
+    ''' Each dropdown row holds a transferor's name as its text and his applicant id as its second column;
     ''' DisplayList reads both back when an entry is picked.
     ''' </summary>
     Sub GetTransferName()
         Dim Lst As ListViewItem
         lst_director.Items.Clear()
-        If Tansferdt.Tables("Jtransferified") IsNot Nothing Then
-            For iCount As Integer = 0 To Tansferdt.Tables("Jtransferified").Rows.Count - 1 Step 1
-                Lst = lst_director.Items.Add(CheckNull(Tansferdt.Tables("Jtransferified").Rows(iCount).Item("Jvoucher"), "0"))
-                Lst.SubItems.Add(getTransferuserName(CheckNull(Tansferdt.Tables("Jtransferified").Rows(iCount).Item("Jtransfertoname"), "")))
+        If Tansferdt.Tables("Applicantmasterid") IsNot Nothing Then
+            For iCount As Integer = 0 To Tansferdt.Tables("Applicantmasterid").Rows.Count - 1 Step 1
+                Lst = lst_director.Items.Add(CheckNull(Tansferdt.Tables("Applicantmasterid").Rows(iCount).Item("Applicantname"), "0"))
+                Lst.SubItems.Add(CheckNull(Tansferdt.Tables("Applicantmasterid").Rows(iCount).Item("Applicantmasterid"), ""))
             Next
         End If
         ArrangeListView(lst_director)
     End Sub
     ''' <summary>
     ''' The nested checks cover a missing dataset, a missing table and an empty table. When any
-    ''' check fails or no Jsno matches, the function falls off its end and returns Nothing, not an
+    ''' check fails or no Id matches, the function falls off its end and returns Nothing, not an
     ''' empty string.
     ''' </summary>
     Private Function getTransferuserName(ByVal userid As Integer) As String
         If Not Applictmaster Is Nothing Then
-            If Not Applictmaster.Tables("Japplicantmaster") Is Nothing Then
-                If Applictmaster.Tables("Japplicantmaster").Rows.Count() > 0 Then
-                    ' The filter is built by concatenation, so userid 7 gives "Jsno=7".
-                    Dim ss() As Data.DataRow = Applictmaster.Tables("Japplicantmaster").Select("Jsno=" & userid)
+            If Not Applictmaster.Tables("ApplicantMaster") Is Nothing Then
+                If Applictmaster.Tables("ApplicantMaster").Rows.Count() > 0 Then
+                    ' The filter is built by concatenation, so userid 7 gives "Id=7".
+                    Dim ss() As Data.DataRow = Applictmaster.Tables("ApplicantMaster").Select("Id=" & userid)
                     If ss.Length > 0 Then
-                        Return CheckNull(ss(0)!Jname, "")
+                        Return CheckNull(ss(0)!FirstApplicantName, "")
                     End If
                 End If
             End If
@@ -147,30 +147,31 @@ Public Class ListTransferdetail
         End If
     End Sub
     ''' <summary>
-    ''' Clears the grid, then adds every transfer row whose Jtransfertoname matches the picked
-    ''' entry's second column, and copies the entry's text into the search box.
+    ''' Clears the grid, then reads and adds every transfer (tblApplicantTransaction) of the picked
+    ''' entry's applicant id, and copies the entry's text into the search box.
     ''' </summary>
     Private Sub DisplayList(ByVal ListS As ListViewItem)
         Dim Lst As ListViewItem
         Me.listShareApplicationMaster.Items.Clear()
         If Not transdt Is Nothing Then
-            If Not transdt.Tables("Jtransferified") Is Nothing Then
+            If Not transdt.Tables("Applicantmasterid") Is Nothing Then
                 Dim Datar As DataRow()
-                Datar = transdt.Tables("Jtransferified").Select("Jtransfertoname=" & ListS.SubItems(1).Text)
+                transdt = New Transfershare_BLL().GetformdataTrnsferReport(CInt(ListS.SubItems(1).Text), Common.W23ACEntitycode)
+                Datar = transdt.Tables("Applicantmasterid").Select("Applicantmasterid=" & ListS.SubItems(1).Text)
                 txt_search.Text = ListS.SubItems(0).Text
                 If Datar.Length > 0 Then
                     For Each Dara As DataRow In Datar
                         ' The value added first lands in the zero-width Id column, and
-                        ' editTransfer parses it as the transfer id; a sixth value, Jtransfersno,
+                        ' editTransfer parses it as the transfer id; a sixth value, Member,
                         ' is added below with no visible header.
-                        Lst = Me.listShareApplicationMaster.Items.Add(CheckNull(Dara.Item("Jvoucher"), "0"))
-                        Lst.SubItems.Add(getCapitalName(CheckNull(Dara.Item("Jsno"), "")))
-                        Lst.SubItems.Add(getTransferuserName(CheckNull(Dara.Item("Jtransfertoname"), "0")))
+                        Lst = Me.listShareApplicationMaster.Items.Add(CheckNull(Dara.Item("code"), "0"))
+                        Lst.SubItems.Add(getCapitalName(CheckNull(Dara.Item("TranscateId"), "")))
+                        Lst.SubItems.Add(getTransferuserName(CheckNull(Dara.Item("ApplicationMasterIdTo"), "0")))
                         ' Only the From value gets thousands separators; the To value is shown as
                         ' stored.
-                        Lst.SubItems.Add(UtilHelper.WL_Numberwithcomma(CheckNull(Dara.Item("Jtransferfrom"), "")))
-                        Lst.SubItems.Add(CheckNull(Dara.Item("Jtransferto"), ""))
-                        Lst.SubItems.Add(CheckNull(Dara.Item("Jtransfersno"), ""))
+                        Lst.SubItems.Add(UtilHelper.WL_Numberwithcomma(CheckNull(Dara.Item("disnoTransfrm"), "")))
+                        Lst.SubItems.Add(CheckNull(Dara.Item("disnoTransTo"), ""))
+                        Lst.SubItems.Add(CheckNull(Dara.Item("Member"), ""))
                     Next
                 End If
             End If
@@ -217,17 +218,17 @@ Public Class ListTransferdetail
         ResultBrasatiaException = Nothing
     End Sub
     ''' <summary>
-    ''' Maps a share category serial to its Jcode in the Jauthorised table, giving an empty string
+    ''' Maps a share category id to its name in the capital master table, giving an empty string
     ''' when capdt, the table or the row is missing.
     ''' </summary>
     Private Function getCapitalName(ByVal Capsno As Integer) As String
         Dim Capita As DataRow()
         Dim Capitaname As String = ""
         If Not capdt Is Nothing Then
-            If Not capdt.Tables("Jauthorised") Is Nothing Then
-                Capita = capdt.Tables("Jauthorised").Select("Jsno = " & Capsno)
+            If Not capdt.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then
+                Capita = capdt.Tables("WEBTB_Issued_Capital_Master").Select("Id = " & Capsno)
                 If Capita.Length > 0 Then
-                    Capitaname = CheckNull(Capita(0)("Jcode"), "")
+                    Capitaname = CheckNull(Capita(0)("txt_captial_master"), "")
                 End If
             End If
         End If

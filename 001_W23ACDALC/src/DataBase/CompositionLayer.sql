@@ -5255,10 +5255,15 @@ CREATE TRIGGER [ShareAllotment_recd_SBMeet] AFTER DELETE ON [ShareAllotment_recd
   DELETE FROM [SBMeet] WHERE [Id] = OLD.[id];
 END;
 -- Registers (transfer of shares): the transfer list reads the saved transfers (TransofShare) in tblApplicantTransaction:
--- one row per transfer with the transferor applicant, his name, the member and the transfer's id as code.
+-- one row per transfer with the transferor applicant, his name, the member and the transfer's id as code,
+-- and for the list's rows its share class (else the transferor's folio's), the transferee applicant and the distinctive numbers from and to.
+ALTER TABLE [tblApplicantTransaction] ADD COLUMN [TranscateId] DOUBLE DEFAULT 0;
+ALTER TABLE [tblApplicantTransaction] ADD COLUMN [ApplicationMasterIdTo] DOUBLE DEFAULT 0;
+ALTER TABLE [tblApplicantTransaction] ADD COLUMN [disnoTransfrm] DOUBLE DEFAULT 0;
+ALTER TABLE [tblApplicantTransaction] ADD COLUMN [disnoTransTo] DOUBLE DEFAULT 0;
 CREATE TRIGGER [TransofShare_tblApplicantTransaction] AFTER INSERT ON [TransofShare] BEGIN
-  INSERT INTO [tblApplicantTransaction] ([ApplicantMasterId], [Applicantname], [Member], [code])
-  SELECT NEW.[ApplicationMasterId], (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]), NEW.[MemberId], NEW.[Id];
+  INSERT INTO [tblApplicantTransaction] ([ApplicantMasterId], [Applicantname], [Member], [code], [TranscateId], [ApplicationMasterIdTo], [disnoTransfrm], [disnoTransTo])
+  SELECT NEW.[ApplicationMasterId], (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]), NEW.[MemberId], NEW.[Id], IFNULL(NULLIF(NEW.[TranscateId], 0), (SELECT [AuthcapialMasterId] FROM [ShareLedgerFolio] WHERE [Id] = NEW.[MemberId])), NEW.[ApplicationMasterIdTo], NEW.[disnoTransfrm], NEW.[disnoTransTo];
 END;
 -- XmlImport
 -- The Form 23ACA XML layout that cls_Generatexml_Form23ACA walks in table order: XML_DATA_TYPE 1 opens an
