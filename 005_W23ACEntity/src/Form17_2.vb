@@ -136,10 +136,14 @@
         End Set
     End Property
 
+    ' The year the form is saved for (the launcher's year chosen), as the launcher's check reads it.
+    Public Property FromYear As String = ""
+    Public Property ToYear As String = ""
+
     ''' <summary>
     ''' Returns the field chosen by the inherited Pvt_Position: 0 ID, 1 FrmType, 2 DataInput1, 3
-    ''' DataInput2, 4 FlagC1, 5 FlagC2, 6 FlagN1, 7 FlagN2, 8 DelFlag, 9 DataInput3. Long and Double
-    ''' values come back boxed in an Object. For any position outside 0 to 9, no branch runs and the
+    ''' DataInput2, 4 FlagC1, 5 FlagC2, 6 FlagN1, 7 FlagN2, 8 DelFlag, 9 DataInput3, 10 FromYear, 11 ToYear. Long and Double
+    ''' values come back boxed in an Object. For any position outside 0 to 11, no branch runs and the
     ''' result stays Nothing.
     ''' </summary>
     Public Overrides Function CurrObjVal() As Object
@@ -184,6 +188,12 @@
             ' particular to this class. Form18_2 puts DelFlag at 9 and its own DataInput3 at 4.
             CurrObjVal = DataInput3
             Exit Function
+        ElseIf Pvt_Position = 10 Then
+            CurrObjVal = FromYear
+            Exit Function
+        ElseIf Pvt_Position = 11 Then
+            CurrObjVal = ToYear
+            Exit Function
 
         End If
 
@@ -191,7 +201,7 @@
 
     ''' <summary>
     ''' Gives the OleDbType for the same position that CurrObjVal uses. Each branch assigns a number
-    ''' that converts to the enum. For a position outside 0 to 9, the result keeps the enum's
+    ''' that converts to the enum. For a position outside 0 to 11, the result keeps the enum's
     ''' default of 0.
     ''' </summary>
     Public Overrides Function CurrObjOleDataType() As System.Data.OleDb.OleDbType
@@ -243,6 +253,9 @@
         ElseIf Pvt_Position = 9 Then
             CurrObjOleDataType = 8048
 
+            Exit Function
+        ElseIf Pvt_Position = 10 Or Pvt_Position = 11 Then
+            CurrObjOleDataType = System.Data.OleDb.OleDbType.VarWChar
             Exit Function
 
         End If
@@ -304,6 +317,12 @@
         ElseIf Pvt_Position = 9 Then
             GetObjName = "DataInput3"
 
+            Exit Function
+        ElseIf Pvt_Position = 10 Then
+            GetObjName = "FromYear"
+            Exit Function
+        ElseIf Pvt_Position = 11 Then
+            GetObjName = "ToYear"
             Exit Function
 
         End If

@@ -227,6 +227,9 @@ Partial Public Class frm_Form17
         End If
         objForm17_BLL.Data_Form17_2.FrmType = Formnumber
         objForm17_BLL.Data_Form17_2.FlagN1 = Val(FormType)
+        ' The year chosen, which the launcher's check and the chooser's list select the form by.
+        objForm17_BLL.Data_Form17_2.FromYear = A.dy.GetFyear()
+        objForm17_BLL.Data_Form17_2.ToYear = A.dy.GetFyear()
         objForm17_BLL.AddForm17_2_List()
     End Sub
 #End Region

@@ -34,14 +34,15 @@ Public Class frm_NewOrUpdate
         If _tbl_data.Tables(Form17_Table_Name.F17_Table_DL) IsNot Nothing Then
             If _tbl_data.Tables(Form17_Table_Name.F17_Table_DL).Rows.Count > 0 Then
                 For Each _dtr As DataRow In _tbl_data.Tables(Form17_Table_Name.F17_Table_DL).Rows
-                    ' The ID becomes the item text, so TEN_MA, NGAY_CN and SO_BANG land at
-                    ' SubItems indexes 1, 2 and 3.
+                    ' The ID becomes the item text, so the three columns land at SubItems indexes
+                    ' 1, 2 and 3. Form17_DALC.GetData returns ID and Frm17_title (text, which the
+                    ' number test below cannot take), so each column reads the saved form's ID.
                     Dim _tmpitem As ListViewItem = lvw_Form17_2_Data.Items.Add(NullToValue(_dtr.Item("ID"), ""))
                     ' IIf evaluates both arguments, so FormatInfor runs even when the late-bound
                     ' comparison of the text with 0 fails and the cell is left empty.
-                    _tmpitem.SubItems.Add(IIf(NullToValue(_dtr.Item("TEN_MA"), "") > 0, NullToValue(UtilHelper.FormatInfor(_dtr.Item("TEN_MA")), ""), ""))
-                    _tmpitem.SubItems.Add(IIf(NullToValue(_dtr.Item("NGAY_CN"), "") > 0, NullToValue(UtilHelper.FormatInfor(_dtr.Item("NGAY_CN")), ""), ""))
-                    _tmpitem.SubItems.Add(NullToValue(_dtr.Item("SO_BANG"), ""))
+                    _tmpitem.SubItems.Add(IIf(NullToValue(_dtr.Item("ID"), "") > 0, NullToValue(UtilHelper.FormatInfor(_dtr.Item("ID")), ""), ""))
+                    _tmpitem.SubItems.Add(IIf(NullToValue(_dtr.Item("ID"), "") > 0, NullToValue(UtilHelper.FormatInfor(_dtr.Item("ID")), ""), ""))
+                    _tmpitem.SubItems.Add(NullToValue(_dtr.Item("ID"), ""))
                 Next
             End If
             ' Runs whenever the table exists, even when it has no rows.
@@ -74,7 +75,7 @@ Public Class frm_NewOrUpdate
         Application.DoEvents()
         If lvw_Form17_2_Data.SelectedItems.Count > 0 Then
             _f17_frm = New frm_Form17()
-            ' The id is the text of SubItems(3), the SO_BANG column filled in _LoadData; Val
+            ' The id is the text of SubItems(3), the ID column filled in _LoadData; Val
             ' yields 0 for non-numeric text, the same id _NewData sends.
             _f17_frm.Sendoption(options.Utility.Option_Var_Table, CInt(Val(lvw_Form17_2_Data.SelectedItems(0).SubItems(3).Text)))
             _f17_frm.MdiParent = _f17_frmParent

@@ -28,15 +28,25 @@ Namespace EForms1
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17 WHERE DataInput = 'U12345MH2020PTC654321'").Rows.Count)
             frm.Close()
 
-            ' Opened with the saved form's id, as the chooser's update does, the values come back.
-            Dim id = CInt(Query("SELECT ID FROM tbl_Form17_2").Rows(0)(0))
-            frm = New frm_Form17()
-            frm.Sendoption("ADD", id)
-            frm.Show()
-            m_UnderTest.Add(frm)
+            ' Run again from the launcher, the chooser lists the form saved for the company and year;
+            ' its update opens that form with the saved values, and a save there updates it.
+            Launch(Main, "ITRRIT_Form17")
+            Dim chooser = Opened(Of frm_NewOrUpdate)()
+            Pump(1000)
+            Dim list = Field(Of ListView)(chooser, "lvw_Form17_2_Data")
+            Assert.Equal(1, list.Items.Count)
+            list.Items(0).Selected = True
+            Field(Of Button)(chooser, "btn_update").PerformClick()
             Pump(1500)
+            frm = Opened(Of frm_Form17)()
             Assert.Equal("U12345MH2020PTC654321", Field(Of TextBox)(frm, "txtBCIN").Text)
             Assert.True(Field(Of DateTimePicker)(frm, "dtpFinYear").Checked)
+            Field(Of TextBox)(frm, "txtBCIN").Text = "U12345MH2020PTC111111"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump(2000)
+            Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
+            Assert.Equal(count, Query("SELECT * FROM tbl_Form17").Rows.Count)
+            Assert.Equal(1, Query("SELECT * FROM tbl_Form17 WHERE DataInput = 'U12345MH2020PTC111111'").Rows.Count)
         End Sub
     End Class
 End Namespace
