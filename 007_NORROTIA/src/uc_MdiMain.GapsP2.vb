@@ -86,9 +86,19 @@ Friend NotInheritable Class MiV
     Friend NotInheritable Class Var
         Friend Const [appName] As String = ""
         Friend Const [Company_Type_NRULE] As String = ""
-        Friend Const [BalanceYear] As Integer = 0
+        ' What the e-form launchers pass where their BLL takes the company (BalanceYear) and the
+        ' year chosen (CompanyTypeDefECA4): the company worked on and the financial year.
+        Friend Shared ReadOnly Property [BalanceYear] As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
         Friend Const [CompanyType] As String = ""
-        Friend Const [CompanyTypeDefECA4] As Integer = 0
+        Friend Shared ReadOnly Property [CompanyTypeDefECA4] As Integer
+            Get
+                Return FinYear
+            End Get
+        End Property
         Friend Const [CompanyTypeLLP] As Boolean = False
         Friend Const [FinancialYear] As String = ""
         Friend Const [Form17] As String = ""

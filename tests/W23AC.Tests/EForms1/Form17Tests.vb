@@ -47,6 +47,13 @@ Namespace EForms1
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
             Assert.Equal(count, Query("SELECT * FROM tbl_Form17").Rows.Count)
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17 WHERE DataInput = 'U12345MH2020PTC111111'").Rows.Count)
+            frm.Close()
+
+            ' The main window's other launcher (U2) finds it too.
+            Launch(Field(Of Object)(Main, "MainWindoProgress"), "Form17_Menu_Click")
+            chooser = Opened(Of frm_NewOrUpdate)()
+            Pump(1000)
+            Assert.Equal(1, Field(Of ListView)(chooser, "lvw_Form17_2_Data").Items.Count)
         End Sub
     End Class
 End Namespace
