@@ -172,6 +172,7 @@ Public Class ListTransferdetail
                         Lst.SubItems.Add(UtilHelper.WL_Numberwithcomma(CheckNull(Dara.Item("disnoTransfrm"), "")))
                         Lst.SubItems.Add(CheckNull(Dara.Item("disnoTransTo"), ""))
                         Lst.SubItems.Add(CheckNull(Dara.Item("Member"), ""))
+                        Lst.SubItems.Add(CheckNull(Dara.Item("Applicantmasterid"), "0"))
                     Next
                 End If
             End If
@@ -248,7 +249,7 @@ Public Class ListTransferdetail
         If listShareApplicationMaster.SelectedItems.Count > 0 Then
 
             RegistrationView = New Frm_Transdetails
-            RegistrationView.Sendoption(CType(listShareApplicationMaster.SelectedItems(0).SubItems(0).Text, Integer), CType(listShareApplicationMaster.SelectedItems(0).SubItems(9).Text, Integer))
+            RegistrationView.Sendoption(CType(listShareApplicationMaster.SelectedItems(0).SubItems(0).Text, Integer), CType(listShareApplicationMaster.SelectedItems(0).SubItems(6).Text, Integer))
             RegistrationView.MdiParent = MainFrm
             ' Close on a modeless form disposes it, so this list is not reused; a fresh instance
             ' is needed to return to it.

@@ -14,7 +14,7 @@ Namespace Registers
 
         Protected ReadOnly Folder As String
         Private ReadOnly m_OldPath As String
-        Private WithEvents m_Closer As New Timer With {.Interval = 200}
+        Protected WithEvents m_Closer As New Timer With {.Interval = 200}
         Protected ReadOnly UnderTest As New List(Of Form)
 
         Protected Sub New()

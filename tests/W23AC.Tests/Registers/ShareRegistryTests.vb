@@ -269,6 +269,15 @@ Namespace Registers
             list.GetType().GetMethod("lst_director_DoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {picks, EventArgs.Empty})
             Dim row = Field(Of ListView)(list, "listShareApplicationMaster").Items.Cast(Of ListViewItem).Single()
             Assert.Equal({"Equity A", "R Iyer", "110"}, {row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(4).Text})
+            ' Its Update opens the details screen on that transfer (the message-box closer waits meanwhile).
+            row.Selected = True
+            m_Closer.Stop()
+            Field(Of Button)(list, "btn_update").PerformClick()
+            Dim opened = Application.OpenForms.OfType(Of Frm_Transdetails)().Single(Function(f) Not UnderTest.Contains(f))
+            UnderTest.Add(opened)
+            m_Closer.Start()
+            Assert.True(list.IsDisposed AndAlso opened.Visible)
+            Assert.Equal("Update", Member(Of Button)(opened, "Cmdsave1").Text)
         End Sub
         <Fact>
         Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
