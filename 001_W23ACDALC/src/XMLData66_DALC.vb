@@ -68,6 +68,11 @@ Public Class XMLData66_DALC : Implements IDisposable
 
                If blnRetVal = True Then
                    cmdObj = New OleDbCommand()
+                   ' The values saved on the screen for the year and form type, under the name the screen reads.
+                   cmdObj.Parameters.Add(New OleDbParameter("FYear", FYear))
+                   cmdObj.Parameters.Add(New OleDbParameter("Form", _frmtype))
+                   paramlist.Add("select * from [tblGeneralInfo] where Fyear = ? and FlagC1 = ?")
+                   valuelist.Add("tblGeneralInfo")
                    ' Quotes in the form type are doubled so it stays inside its quoted literal,
                    ' e.g. O'X becomes O''X. FYear is an Integer, so it is inserted without
                    ' quoting.
@@ -100,6 +105,11 @@ Public Class XMLData66_DALC : Implements IDisposable
                Dim blnRetVal As Boolean = ConObj.Open
                If blnRetVal = True Then
                    cmdObj = New OleDbCommand()
+                   ' The values saved on the Form 66 screen for the year, under the name the XML writer reads.
+                   cmdObj.Parameters.Add(New OleDbParameter("FYear", FYear))
+                   cmdObj.Parameters.Add(New OleDbParameter("Form", "FORM66"))
+                   paramlist.Add("select * from [tblGeneralInfo] where Fyear = ? and FlagC1 = ?")
+                   valuelist.Add("tblGeneralInfo")
                    paramlist.Add("sp_AC_GetDistinctEmployee")
                    valuelist.Add("Def")
                    paramlist.Add("paraFYear=" & FYear)

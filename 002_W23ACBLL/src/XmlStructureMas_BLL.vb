@@ -101,7 +101,7 @@ Partial Public Class XmlStructureMas_BLL
 
     ''' <summary>
     ''' Same fetch, merge and retry path as the Form23ACA method, with its own dialog constants.
-    ''' The only form table taken from the year's Form66 set is TempData_Form66.
+    ''' The only form table taken from the year's Form66 set is XMLStructureMas_66.
     ''' </summary>
     Public Function GetData_XmlStructure_Form66(ByVal Fyear As Integer) As DataSet
         Dim ds As New DataSet
@@ -117,8 +117,8 @@ Partial Public Class XmlStructureMas_BLL
                     ' If the Form66 set lacks this table, the method still succeeds and
                     ' returns only the designation tables. Callers must check for the table by
                     ' name before reading it.
-                    If dset_Form66.Tables("TempData_Form66") IsNot Nothing Then
-                        Dim newBtableForm20 As DataTable = dset_Form66.Tables("TempData_Form66").Copy
+                    If dset_Form66.Tables("XMLStructureMas_66") IsNot Nothing Then
+                        Dim newBtableForm20 As DataTable = dset_Form66.Tables("XMLStructureMas_66").Copy
                         newBtableForm20.AcceptChanges()
                         ds.Tables.Add(newBtableForm20)
                         ds.AcceptChanges()

@@ -207,14 +207,14 @@ Partial Public Class MdiMain
             If (frmFORM66 Is Nothing) Then
                 frmFORM66 = New frm_FORM66
                 frmFORM66.MdiParent = Me
-                frmFORM66.SendOption("AOC1")
+                frmFORM66.SendOption("FORM66")
                 frmFORM66.Show()
 
             Else
                 If frmFORM66.IsDisposed Then
                     frmFORM66 = New frm_FORM66
                     frmFORM66.MdiParent = Me
-                    frmFORM66.SendOption("AOC1")
+                    frmFORM66.SendOption("FORM66")
                     frmFORM66.Show()
                 Else
                     Dim bln As Boolean = frmFORM66.Focus()

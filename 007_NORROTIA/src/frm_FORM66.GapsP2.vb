@@ -10,5 +10,6 @@ Partial Public Class frm_FORM66
     Private Const CNCodeDirectorPosition As Integer = 0
     Private Const CNCodeDirectorName As Integer = 0
     Private Const CNID As Integer = 0
-    Private Const CNData As Integer = 0
+    ' The Data column of the saved rows (tblGeneralInfo: ID, Data, ...).
+    Private Const CNData As Integer = 1
 End Class

@@ -5286,3 +5286,21 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
+-- h32
+-- The Form 66 XML layout that cls_GenerateXMLForm66 walks in table order (read as XMLStructureMas_66):
+-- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value saved on the Form 66
+-- screen (tblGeneralInfo) under the element name SchemeName, shown by WidthPattern (1 a number, 4 YES/NO, 5 a date).
+INSERT INTO [MasterDetail_66] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
+  ('Form66', '1', NULL, NULL, NULL, NULL, 1),
+  ('FINSTARTDATE', '3', '6', 'tblGeneralInfo', 'FINSTARTDATE', '5', 2),
+  ('FINENDDATE', '3', '6', 'tblGeneralInfo', 'FINENDDATE', '5', 3),
+  ('QQQQG', '3', '6', 'tblGeneralInfo', 'QQQQG', '4', 4),
+  ('AGMDATE', '3', '6', 'tblGeneralInfo', 'AGMDATE', '5', 5),
+  ('DUEEAGM', '3', '6', 'tblGeneralInfo', 'DUEEAGM', '5', 6),
+  ('QQQQF', '3', '6', 'tblGeneralInfo', 'QQQQF', '4', 7),
+  ('DTEXTGRANT', '3', '6', 'tblGeneralInfo', 'DTEXTGRANT', '5', 8),
+  ('AUTHCAPDIR', '3', '6', 'tblGeneralInfo', 'AUTHCAPDIR', '1', 9),
+  ('Form66', '2', NULL, NULL, NULL, NULL, 10);
+-- Form 66's signatory list reads the same auditors (ScheduleData) and finds the saved signatory among them by ID.
+DROP VIEW [ScheduleData];
+CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id], [id] AS [ID] FROM [AuditorMaster];

@@ -1,0 +1,124 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports W23ACDALC
+Imports Xunit
+
+Namespace XmlImport
+    ''' <summary>
+    ''' The Form 66, Form 20B and MGT-7 XML menus, each started as its launcher starts it, on a temp
+    ''' database holding one saved company and a chosen year: the values saved on the screen reach
+    ''' the XML file. Needs a display (Xvfb).
+    ''' </summary>
+    Public Class FormXmlGeneratorsTests
+        Implements IDisposable
+
+        Private ReadOnly m_Folder As String
+        Private ReadOnly m_OldPath As String
+        Private WithEvents m_Closer As New Timer With {.Interval = 300}
+        Private ReadOnly m_UnderTest As New List(Of Form)
+        Private ReadOnly m_Messages As New List(Of String)
+
+        Public Sub New()
+            m_Folder = Path.Combine(Path.GetTempPath(), "FormXml_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
+            m_OldPath = DatabaseSetup.DBPath
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
+            ' Names registered by earlier tests point at their own folders: this test's database replaces them.
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, DatabaseSetup.DBOrganisation)
+            SavedCompany.Save(setFields:=Sub(bll) bll.Data_CompanyMaster.CompanyCIN = "U12345MH2010PTC123456")
+            CLSCompny.c_CompId = 1
+            Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
+            m_Closer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            m_Closer.Stop()
+            For Each f As Form In m_UnderTest
+                If Not f.IsDisposed Then f.Close()
+            Next
+            DatabaseSetup.DBPath = m_OldPath
+        End Sub
+
+        ' Modal message boxes and dialogs are closed, and their text kept.
+        Private Sub CloseDialogs() Handles m_Closer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                    Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+            Return DirectCast(form.Controls.Find(name, True)(0), T)
+        End Function
+
+        Private Shared Sub Exec(ByVal sql As String)
+            ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, "FormXmlGeneratorsTests")
+            Dim con As New ConClass("FormXmlGeneratorsTests")
+            Assert.True(con.Open())
+            Dim cmd As Object = Activator.CreateInstance(GetType(ConClass).Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+            cmd.CommandText = sql
+            con.ExecuteNonQuery(cmd)
+            con.Close()
+        End Sub
+
+        Private Shared Sub Pump(Optional ByVal ms As Integer = 1500)
+            Dim stopAt As Date = Date.Now.AddMilliseconds(ms)
+            Do While Date.Now < stopAt
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+        End Sub
+
+        ' The XML files a click writes into a folder (pattern: their names).
+        Private Function Written(ByVal folder As String, ByVal pattern As String, ByVal click As Action) As List(Of String)
+            Directory.CreateDirectory(folder)
+            Dim before = Directory.GetFiles(folder, pattern)
+            click()
+            Pump(800)
+            Return Directory.GetFiles(folder, pattern).Except(before).ToList()
+        End Function
+
+        <Fact>
+        Public Sub Form66XmlHoldsTheValuesSavedOnItsScreen()
+            Exec("INSERT INTO AuditorMaster (auditor_name, display_name) VALUES ('R Shah', 'R Shah')")
+            ' As M6:205 opens it, past its ChkValue check.
+            Dim frm As New frm_FORM66
+            m_UnderTest.Add(frm)
+            frm.SendOption("FORM66")
+            frm.Show()
+            Pump()
+            Dim year As Integer = Global.Brasatia.W23ACLib.fnGetCurrentYear()
+            Dim fromDate = Field(Of DateTimePicker)(frm, "dt_finyearPeriodFRom")
+            fromDate.Checked = True
+            fromDate.Value = New Date(year, 4, 1)
+            Dim toDate = Field(Of DateTimePicker)(frm, "dt_finyearPeriodTo")
+            toDate.Checked = True
+            toDate.Value = New Date(year + 1, 3, 31)
+            Field(Of RadioButton)(frm, "rb_frmWhthrAGMHeldYes").Checked = True
+            Dim agm = Field(Of DateTimePicker)(frm, "dt_frmAGMDate")
+            agm.Checked = True
+            agm.Value = New Date(year + 1, 9, 20)
+            Field(Of DateTimePicker)(frm, "dt_frmDueDateAGM").Checked = True
+            Field(Of DateTimePicker)(frm, "dtp_dated").Checked = True
+            Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "500000"
+            Field(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(800)
+            Assert.Contains("Record saved successfully.", m_Messages)
+            Dim made = Written(Application.StartupPath, "Temp*.xml", Sub() Field(Of Button)(frm, "Button1").PerformClick())
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
+            Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
+            File.Delete(made(0))
+            Assert.Equal("Form66", xml.Name.LocalName)
+            Assert.Equal((year + 1) & "-09-20", xml.Element("AGMDATE").Value)
+            Assert.Equal(year & "-04-01", xml.Element("FINSTARTDATE").Value)
+            Assert.Equal("YES", xml.Element("QQQQG").Value)
+            Assert.Equal("500000", xml.Element("AUTHCAPDIR").Value)
+        End Sub
+    End Class
+End Namespace
