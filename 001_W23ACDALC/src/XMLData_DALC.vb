@@ -20,7 +20,10 @@ Public Class XMLData_DALC
         ' Holds only the file name, not a full connection string. Every query method below hands
         ' it to a new ConClass, so they all read the company file prepared above.
         pv_ConnStr = DatabaseSetup.DBComp & CompID & ".mdb"
+        pv_CompId = CompID
     End Sub
+    ' The company the MGT-7 values are read for.
+    Private pv_CompId As Integer
 
     ''' <summary>
     ''' Sends three pairs: the tblComp query keyed by CompID, then "*" with AuditorName, then
@@ -585,6 +588,12 @@ Public Class XMLData_DALC
             If _objOleDbConClass.Open() Then
 
                 objOleDbCommand = New OleDbCommand
+                ' The company's and the year's values for the MGT-7 XML (MGT7Data: Prefix names a
+                ' value, DataValue holds it), under the name the XML writer's layout rows give.
+                objOleDbCommand.Parameters.Add(New OleDbParameter("FYear", FYear))
+                objOleDbCommand.Parameters.Add(New OleDbParameter("CompId", pv_CompId))
+                _SelectColNames.Add("select * from [MGT7Data] where (Fyear = ? or Fyear is null) and (CompanyId = ? or CompanyId is null)")
+                _FilterColNames.Add("MGT7Data")
 
 
                 _intFirst = _SelectColNames.Add("select * from [tblComp] ")

@@ -1601,6 +1601,9 @@ Public Class XmlStructureMas_DALC
 #End Region
 
                 cmd = New Data.OleDb.OleDbCommand
+                ' The MGT-7 XML layout, under the name the BLL copies for the XML writer.
+                arrtbl.Add("select * from XMLMGT7")
+                arrcol.Add("XMLMGT7")
 
                 ' The five MGT7 results are the scheme row, district codes, the
                 ' MemberAuditorRelated column, disposal-mode codes and countries.

@@ -401,7 +401,7 @@ Partial Public Class Frm_genrateMGT7
         frm.Show()
         Application.DoEvents()
 
-        Dim objGenerateXml As New cls_GenerateXML_FormMGT7(Companyid)
+        Dim objGenerateXml As New cls_GenerateXML_FormMGT7(A.dy.GetFyear())
         If objGenerateXml.Validate() Then
             objGenerateXml.GenerateXml(outputPath)
             frm.Close()

@@ -48,11 +48,15 @@ Partial Public Class cls_GenerateXML_FormMGT7
         Return GetDataValue(dataRef, "", 0, 0)
     End Function
 
-    ''' <summary>The form value under the first data reference (the second when the first holds none).</summary>
+    ''' <summary>
+    ''' The value saved under a data reference: in the form data's table dataRef1, the DataValue of
+    ''' the row whose Prefix is dataRef2 (as GenerateXml reads the 986311 table); "" when there is none.
+    ''' </summary>
     Private Function GetDataValue(ByVal dataRef1 As Object, ByVal dataRef2 As Object, ByVal column1 As Integer, ByVal column2 As Integer) As String
-        Dim v As String = GetFieldText(cls_GenerateXML_FormMGT7.TABLE_FormInfor, "", column1, CInt(Val(NullToString(dataRef1))))
-        If v = "" AndAlso NullToString(dataRef2) <> "" Then v = GetFieldText(cls_GenerateXML_FormMGT7.TABLE_FormInfor, "", column2, CInt(Val(NullToString(dataRef2))))
-        Return v
+        If dsGenData Is Nothing OrElse NullToString(dataRef1) = "" OrElse dsGenData.Tables(NullToString(dataRef1)) Is Nothing Then Return ""
+        Dim rows As DataRow() = dsGenData.Tables(NullToString(dataRef1)).Select("Prefix = '" & NullToString(dataRef2).Replace("'", "''") & "'")
+        If rows.Length = 0 Then Return ""
+        Return FormatXMLValue(ConvertoString(rows(0)("DataValue")).Trim)
     End Function
 
     ' The lookups below are keyed by hidden codes that no table of the program holds: each gives the empty value.

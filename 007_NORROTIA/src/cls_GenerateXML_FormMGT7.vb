@@ -210,11 +210,11 @@ Partial Public Class cls_GenerateXML_FormMGT7
                                 GrpMGT7_408()
                             End If
                         Else
-                            sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim)
-                            ' When TwoSameRowAsFirst is 1, a second element opening with the
-                            ' alternate prefix is written before the closing tag.
+                            sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim & """>")
+                            ' When TwoSameRowAsFirst is 1, a second element with the alternate
+                            ' prefix is written before the closing tag.
                             If AC.vxv(ObjRow("TwoSameRowAsFirst"), AC.vvn) = 1 Then
-                                sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("TwoSameRowAsFirstPrefix")).Trim)
+                                sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("TwoSameRowAsFirstPrefix")).Trim & """/>")
                             End If
                             sbXml.Append("</data>")
                         End If
@@ -222,7 +222,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                     ElseIf AC.vxv(ObjRow("Visible"), AC.vvn) = 1 Then
                         ' When Visible is 1, the element is written with no value. Rows whose
                         ' Visible value is anything other than 0, 1 or 2 write nothing at all.
-                        sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim & "</data>")
+                        sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim & """></data>")
 
                     ElseIf AC.vxv(ObjRow("Visible"), AC.vvn) = 2 Then
 
@@ -284,13 +284,11 @@ Partial Public Class cls_GenerateXML_FormMGT7
 
                         End If
 
-                        sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim)
+                        sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim & """>")
 
                         If AC.vxv(ObjRow("TwoSameRowAsFirst"), AC.vvn) = 1 Then
-                            sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("TwoSameRowAsFirstPrefix")).Trim)
+                            sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("TwoSameRowAsFirstPrefix")).Trim & """/>")
                         End If
-
-                        sbXml.Append("</data>")
 
                         ' DataRefType picks the value source. Type 1 writes the DataRef2 text as
                         ' it stands. Type 2 looks up using both references and their column
@@ -304,7 +302,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                             sbXml.Append(AC.vxv(GetDataValue(AC.aazp(ObjRow("DataRef2")))))
                         End If
 
-                        sbXml.Append("  <data  id=""" & AC.aazp(ObjRow("Prefix")).Trim & "</data>")
+                        sbXml.Append("</data>")
 
                     End If
 
@@ -314,6 +312,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
 
         End If
 
+        sbXml.Append(vbCrLf & "  </MGT7>")
         ' WriteAllText creates the file or replaces an existing one.
         IO.File.WriteAllText(PdfPath, sbXml.ToString)
 

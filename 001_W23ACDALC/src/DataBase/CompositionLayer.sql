@@ -5304,3 +5304,26 @@ INSERT INTO [MasterDetail_66] ([ElementName], [Children], [DataType], [MasterNam
 -- Form 66's signatory list reads the same auditors (ScheduleData) and finds the saved signatory among them by ID.
 DROP VIEW [ScheduleData];
 CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id], [id] AS [ID] FROM [AuditorMaster];
+-- The MGT-7 XML layout that cls_GenerateXML_FormMGT7 walks by orderno (read as XMLMGT7): Visible 2 writes
+-- <data id="Prefix">value</data>, DataRefType 2 taking the value from the form data's table DataRef1 (the
+-- row whose Prefix is DataRef2).
+CREATE TABLE [XMLMGT7] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [Prefix] TEXT COLLATE NOCASE, [Visible] INT DEFAULT 0, [orderno] INT DEFAULT 0,
+  [TwoSameRowAsFirst] INT DEFAULT 0, [TwoSameRowAsFirstPrefix] TEXT COLLATE NOCASE, [DataRefType] INT DEFAULT 0, [DataRef1] TEXT COLLATE NOCASE,
+  [DataRef2] TEXT COLLATE NOCASE, [DataRef1Column] INT DEFAULT 0, [DataRef2Column] INT DEFAULT 0);
+INSERT INTO [XMLMGT7] ([Prefix], [Visible], [orderno], [DataRefType], [DataRef1], [DataRef2]) VALUES
+  ('CIN', 2, 1, 2, 'MGT7Data', 'CIN'),
+  ('CompanyName', 2, 2, 2, 'MGT7Data', 'CompanyName'),
+  ('RegisteredOffice', 2, 3, 2, 'MGT7Data', 'RegisteredOffice'),
+  ('Email', 2, 4, 2, 'MGT7Data', 'Email'),
+  ('FinancialYearFrom', 2, 5, 2, 'MGT7Data', 'FinancialYearFrom'),
+  ('FinancialYearTo', 2, 6, 2, 'MGT7Data', 'FinancialYearTo');
+-- The values the MGT-7 XML writes (read as MGT7Data for the company and year): the company master's CIN,
+-- name, registered office and e-mail, and the financial year's first and last day.
+CREATE VIEW [MGT7Data] AS
+  SELECT c.[id] AS [CompanyId], NULL AS [Fyear], 'CIN' AS [Prefix], m.[CompanyCIN] AS [DataValue] FROM [comaster] c LEFT JOIN [tblCompanyMaster] m ON m.[Id] = c.[id]
+  UNION ALL SELECT [id], NULL, 'CompanyName', [CompanyName] FROM [comaster]
+  UNION ALL SELECT r.[CompanyMasterId], NULL, 'RegisteredOffice', trim(IFNULL(a.[Line1], '') || ' ' || IFNULL(a.[Line2], '') || ' ' || IFNULL(a.[City], '') || ' ' || IFNULL(a.[Pin], ''))
+    FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID]
+  UNION ALL SELECT r.[CompanyMasterId], NULL, 'Email', a.[email] FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID]
+  UNION ALL SELECT NULL, [id], 'FinancialYearFrom', date([id] || '-04-01') FROM [YearMaster] WHERE [name] = 'From Date'
+  UNION ALL SELECT NULL, [id], 'FinancialYearTo', date(([id] + 1) || '-03-31') FROM [YearMaster] WHERE [name] = 'From Date';

@@ -48,13 +48,18 @@ Namespace XmlImport
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                    f.Close()
+                    ' A question is answered Yes, as the user going on with the job.
+                    Dim yes = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                    If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                 End If
             Next
         End Sub
 
         Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-            Return DirectCast(form.Controls.Find(name, True)(0), T)
+            Dim found = form.Controls.Find(name, True)
+            If found.Length > 0 Then Return DirectCast(found(0), T)
+            ' A control the designer adds without a name, read through its field.
+            Return DirectCast(form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), T)
         End Function
 
         Private Shared Sub Exec(ByVal sql As String)
@@ -119,6 +124,25 @@ Namespace XmlImport
             Assert.Equal(year & "-04-01", xml.Element("FINSTARTDATE").Value)
             Assert.Equal("YES", xml.Element("QQQQG").Value)
             Assert.Equal("500000", xml.Element("AUTHCAPDIR").Value)
+        End Sub
+
+        <Fact>
+        Public Sub MGT7XmlHoldsTheCompanysSavedValuesForTheYear()
+            ' As M9:585 opens it (OpenFormMGT7), past its adoption question.
+            Dim frm As New Frm_genrateMGT7
+            m_UnderTest.Add(frm)
+            frm.SendOption("Equity Capital")
+            frm.Show()
+            Pump()
+            Dim made = Written(Path.Combine(Application.StartupPath, "Layout"), "*.xml", Sub() Field(Of Button)(frm, "cmd_Generate").PerformClick())
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
+            Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
+            File.Delete(made(0))
+            Dim value = Function(id As String) xml.Elements("data").Single(Function(d) d.Attribute("id").Value = id).Value
+            Assert.Equal("U12345MH2010PTC123456", value("CIN"))
+            Assert.Equal("Acme Private Limited", value("CompanyName"))
+            Assert.Equal("2023-04-01", value("FinancialYearFrom"))
+            Assert.Equal("2024-03-31", value("FinancialYearTo"))
         End Sub
     End Class
 End Namespace
