@@ -37,7 +37,7 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
 
     ''' <summary>
     ''' The caller must pass a webexception object, because its Message is read in Finally. The
-    ''' function returns False after a commit and True after a rollback.
+    ''' function returns True after a commit and False after a rollback.
     ''' </summary>
     Public Function Insert(ByVal alist_GenInfo As ArrayList, ByVal alist_DirDetail20B As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         'Implemtation to save the record
@@ -148,9 +148,9 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
             ' transaction is rolled back together.
             If wsException.Message = "Success" Then
                 Conn.Commit()
+                bReturnValue = True
             Else
                 Dim bReturnRollBack As Boolean = Conn.RollBack()
-                bReturnValue = True
             End If
             ' The connection is closed on every path, whether the transaction was committed or
             ' rolled back.

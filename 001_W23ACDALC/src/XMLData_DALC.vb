@@ -536,6 +536,12 @@ Public Class XMLData_DALC
         Try
             If _objOleDbConClass.Open() Then
                 objOleDbCommand = New OleDbCommand
+                ' The company's and the year's values for the Form 20B XML (Form20BData: Seq names a
+                ' value, Data holds it), under the name the XML writer reads.
+                objOleDbCommand.Parameters.Add(New OleDbParameter("FYear", FYear))
+                objOleDbCommand.Parameters.Add(New OleDbParameter("CompId", pv_CompId))
+                _SelectColNames.Add("select * from [Form20BData] where (Fyear = ? or Fyear is null) and (CompanyId = ? or CompanyId is null)")
+                _FilterColNames.Add("Form20BData")
 
 
                 _SelectColNames.Add("select * from [tblComp] ")

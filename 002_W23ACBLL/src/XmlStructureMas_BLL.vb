@@ -194,10 +194,10 @@ Partial Public Class XmlStructureMas_BLL
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form20B = RemotClass_Obj.GetData_XmlStructure_Form20B(Fyear)
                 If dset_Form20B IsNot Nothing Then
-                    ' A missing TempData_Form20B table is not an error. The method still exits
+                    ' A missing XMLStructureMas_20B table is not an error. The method still exits
                     ' the loop normally and returns the designation tables alone.
-                    If dset_Form20B.Tables("TempData_Form20B") IsNot Nothing Then
-                        Dim newBtableForm20 As DataTable = dset_Form20B.Tables("TempData_Form20B").Copy
+                    If dset_Form20B.Tables("XMLStructureMas_20B") IsNot Nothing Then
+                        Dim newBtableForm20 As DataTable = dset_Form20B.Tables("XMLStructureMas_20B").Copy
                         newBtableForm20.AcceptChanges()
                         ds.Tables.Add(newBtableForm20)
                         ds.AcceptChanges()

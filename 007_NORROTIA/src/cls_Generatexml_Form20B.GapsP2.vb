@@ -1,27 +1,31 @@
 ' Members that cls_Generatexml_Form20B uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' The layout rows (MasterDetail_20B, read as XMLStructureMas_20B): Children 1 opens the element
+' ElementName (tWebGrid), 2 closes it (tNormal), 3 writes it; its DataType 1 writes SchemeName as it
+' stands, 2 the value saved under the name SchemeName (Seq) in the table MasterNamespace (Form20BData),
+' shown by WidthPattern as 1 a number, 3 text, 4 true/false, 5 a date, 6 a whole number.
 Partial Public Class cls_Generatexml_Form20B
-    Private Const col_FORM20B_xWtHeadType As String = ""
-    Private Const tWebGrid As String = ""
-    Private Const col_FORM20B_xID As String = ""
-    Private Const col_FORM20B_xRowAttribute As String = ""
-    Private Const col_FORM20B_wRowAttribute As String = ""
-    Private Const tNormal As String = ""
-    Private Const Int_Switch As String = ""
-    Private Const col_FORM20B_XmlDataType As String = ""
-    Private Const col_FORM20B_xValue As String = ""
-    Private Const col_FORM20B_DataType As String = ""
-    Private Const col_FORM20B_Precision As String = ""
-    Private Const col_FORM20B_xTable As String = ""
-    Private Const col_FORM20B_Seq As String = ""
-    Private Const Int_Decimal As String = ""
-    Private Const col_FORM20B_extme As String = ""
-    Private Const Int_Char As String = ""
-    Private Const Int_Date As String = ""
-    Private Const Int_Integer As String = ""
-    Private Const col_FORM20B_valer As String = ""
-    Private Const col_FORM20B_valchar As String = ""
+    Private Const col_FORM20B_xWtHeadType As String = "Children"
+    Private Const tWebGrid As String = "1"
+    Private Const col_FORM20B_xID As String = "ElementName"
+    Private Const col_FORM20B_xRowAttribute As String = "Mandatory"
+    Private Const col_FORM20B_wRowAttribute As String = "Attibutes"
+    Private Const tNormal As String = "2"
+    Private Const Int_Switch As String = "4"
+    Private Const col_FORM20B_XmlDataType As String = "DataType"
+    Private Const col_FORM20B_xValue As String = "SchemeName"
+    Private Const col_FORM20B_DataType As String = "WidthPattern"
+    Private Const col_FORM20B_Precision As String = "SrNo"
+    Private Const col_FORM20B_xTable As String = "MasterNamespace"
+    Private Const col_FORM20B_Seq As String = "Seq"
+    Private Const Int_Decimal As String = "1"
+    Private Const col_FORM20B_extme As String = "Data"
+    Private Const Int_Char As String = "3"
+    Private Const Int_Date As String = "5"
+    Private Const Int_Integer As String = "6"
+    Private Const col_FORM20B_valer As String = "Data"
+    Private Const col_FORM20B_valchar As String = "Data"
     Private Const EntityXMLVersion As Integer = 0
     Private Const register_address As String = ""
     Private Const col_reg_add3 As Integer = 0
@@ -64,7 +68,12 @@ Partial Public Class cls_Generatexml_Form20B
     Private Const col_FORM20B_CodeID As String = ""
     Private Const col_FORM20B_CodeName As String = ""
     Private NotInheritable Class EnumCoMode
-        Friend Const [AOPConsolidated] As Integer = 0
+        ' The company worked on, whose values the data layer reads.
+        Friend Shared ReadOnly Property AOPConsolidated As Integer
+            Get
+                Return CLSCompny.c_CompId
+            End Get
+        End Property
     End Class
     Private NotInheritable Class ErrorType
         Friend Const [ErrorMessages] As Integer = 0
@@ -81,7 +90,7 @@ Partial Public Class cls_Generatexml_Form20B
         If value Is Nothing Then Return ""
         Return value.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;").Replace("'", "&apos;")
     End Function
-    Private Const tbl_FORM20B_addl_info As String = ""
-    Private Const tbl_FORM20B_general As String = ""
-    Private Const tbl_FORM20B_summ_Details As String = ""
+    Private Const tbl_FORM20B_addl_info As String = "Form20BData"
+    Private Const tbl_FORM20B_general As String = "Form20BData"
+    Private Const tbl_FORM20B_summ_Details As String = "Form20BData"
 End Class

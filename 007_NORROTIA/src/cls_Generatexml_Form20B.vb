@@ -91,10 +91,10 @@ Public Class cls_Generatexml_Form20B
         If ds_InputXML IsNot Nothing Then
 
 
-            If ds_InputXML.Tables("Header") IsNot Nothing Then
+            If ds_InputXML.Tables("XMLStructureMas_20B") IsNot Nothing Then
                 ' Each Header row is one step of output, and rows are handled strictly in table
                 ' order, so opening and closing rows must be ordered correctly in the template.
-                For Each dr As DataRow In ds_InputXML.Tables("Header").Rows
+                For Each dr As DataRow In ds_InputXML.Tables("XMLStructureMas_20B").Rows
 
                     ' An empty type defaults to "0", which matches none of the branches, so that
                     ' row writes nothing. A tWebGrid row opens a container tag and leaves it open.
@@ -158,6 +158,7 @@ Public Class cls_Generatexml_Form20B
 
 
         End If
+        psb = sb.Append("</body>" & vbCrLf)
         ' Writes the whole accumulated buffer as text, replacing any existing file at PdfPath.
         System.IO.File.WriteAllText(PdfPath, sb.ToString())
     End Sub

@@ -375,6 +375,8 @@ Partial Public Class frm_XMLGen20B
             ' Reloading makes the grids and fields show what is now stored for the year.
             LoadData()
             ChkCol = False
+            ' The data is saved: the XML may now be made (btn_genlexcel).
+            isConfirm = True
 
             'Set property UIProperty For Object form 
             resetPropertyAfterSave()

@@ -37,13 +37,23 @@ Partial Public Class frm_XMLGen20B
     Friend WithEvents RBBasic_ifrs As New TextBox
     Friend WithEvents LBasic_date As New Label
     Friend WithEvents DTBasic_date As New TextBox
-    Private Const strConnectionString As String = ""
+    ' The company worked on, whose database the save writes to.
+    Private ReadOnly Property strConnectionString As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Const GRID_Direct_ID_COLUMN As Integer = 0
     Private Const GRID_DirDetailsPercent_COLUMN As Integer = 0
     Private Const GRID_DirDetailsSigned_COLUMN As Integer = 0
     Private Const GRID_Dir34_DateOfAuditors_COLUMN As Integer = 0
     Private Const GRID_Dir34_DateOfSign_COLUMN As Integer = 0
-    Private Const gc_DemoVersion As String = ""
+    ' The program's demo flag (set by the registration check).
+    Private ReadOnly Property gc_DemoVersion As Boolean
+        Get
+            Return gg_IsDemo
+        End Get
+    End Property
     Private Const gc_projectcode As String = ""
     Private NotInheritable Class clsEnCheshbon
         Friend Const [CHESHBON] As String = ""

@@ -14,7 +14,12 @@ Partial Class frm_XMLGen20B
         If s.StartsWith("(") AndAlso s.EndsWith(")") Then Return -Val(s.Substring(1, s.Length - 2))
         Return Val(s)
     End Function
-    Friend strfinyear As Object
+    ' The financial year chosen at start.
+    Friend ReadOnly Property strfinyear As Object
+        Get
+            Return FinYear
+        End Get
+    End Property
     Friend Function CvStr(ParamArray args() As Object) As String
         ' Text of a value: Nothing and DBNull give "".
         If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""

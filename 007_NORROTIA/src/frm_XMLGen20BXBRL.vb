@@ -45,6 +45,8 @@ Partial Public Class frm_XMLGen20B
     Public Sub SendOption(ByVal Frmtype As String)
         ThisFormSettings(Me)
         CurYear = CvNum(strfinyear)
+        ' The save and the XML work on the same year.
+        FY = CurYear : F_Year = CurYear
         CurFinYear = Frmtype
     End Sub
 

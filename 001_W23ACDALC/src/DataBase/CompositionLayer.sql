@@ -5327,3 +5327,18 @@ CREATE VIEW [MGT7Data] AS
   UNION ALL SELECT r.[CompanyMasterId], NULL, 'Email', a.[email] FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID]
   UNION ALL SELECT NULL, [id], 'FinancialYearFrom', date([id] || '-04-01') FROM [YearMaster] WHERE [name] = 'From Date'
   UNION ALL SELECT NULL, [id], 'FinancialYearTo', date(([id] + 1) || '-03-31') FROM [YearMaster] WHERE [name] = 'From Date';
+-- The Form 20B XML layout that cls_Generatexml_Form20B walks in table order (read as XMLStructureMas_20B):
+-- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value DataType 2 takes from
+-- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text).
+INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
+  ('Form20B', '1', NULL, NULL, NULL, NULL, 1),
+  ('CIN', '3', '2', 'Form20BData', 'CIN', '3', 2),
+  ('CompanyName', '3', '2', 'Form20BData', 'CompanyName', '3', 3),
+  ('RegisteredOffice', '3', '2', 'Form20BData', 'RegisteredOffice', '3', 4),
+  ('FinancialYearFrom', '3', '2', 'Form20BData', 'FinancialYearFrom', '3', 5),
+  ('FinancialYearTo', '3', '2', 'Form20BData', 'FinancialYearTo', '3', 6),
+  ('Form20B', '2', NULL, NULL, NULL, NULL, 7);
+-- The values the Form 20B XML writes (read as Form20BData for the company and year): those the MGT-7 XML
+-- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name).
+CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]
+  UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], [Data] FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';

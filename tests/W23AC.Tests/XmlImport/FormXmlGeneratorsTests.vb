@@ -127,6 +127,25 @@ Namespace XmlImport
         End Sub
 
         <Fact>
+        Public Sub Form20BXmlHoldsTheCompanysSavedValuesForTheYear()
+            ' As M6:298 opens the screen; its Generate (Gen_btnApprove) runs the writer for the year it was opened for.
+            Dim frm As New frm_XMLGen20B
+            m_UnderTest.Add(frm)
+            frm.SendOption("AOC1")
+            frm.Show()
+            Pump()
+            Dim year As Integer = CInt(frm.GetType().GetField("F_Year", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))
+            Dim writer As New cls_Generatexml_Form20B(year)
+            Assert.True(writer.Validate())
+            Dim file As String = Path.Combine(m_Folder, "f20B.xml")
+            writer.GenerateXml(file)
+            Dim xml = Global.System.Xml.Linq.XDocument.Load(file).Root.Element("Form20B")
+            Assert.Equal("U12345MH2010PTC123456", xml.Element("CIN").Value)
+            Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
+            Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)
+        End Sub
+
+        <Fact>
         Public Sub MGT7XmlHoldsTheCompanysSavedValuesForTheYear()
             ' As M9:585 opens it (OpenFormMGT7), past its adoption question.
             Dim frm As New Frm_genrateMGT7
