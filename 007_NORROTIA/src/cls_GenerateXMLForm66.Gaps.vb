@@ -1,6 +1,6 @@
 ' Members that the pieces of cls_GenerateXMLForm66 use and no piece declares, written from their callers.
-' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
-' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
+' The layout, markup, column and type names the writer walks are given (see SubRSREGIS); the other
+' values no caller shows (constants given "") are plain stand-ins holding the type's empty value.
 Partial Class cls_GenerateXMLForm66
     ' A cell as the type asked for: TypeNumber or TypeCurrency a number (0 for a null or a value
     ' that is no number), TypeString its text ("" for a null).

@@ -1,6 +1,7 @@
 ' Members that cls_Generatexml_Form20B uses and no piece declares, written from their callers.
-' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' The layout's column and type names and the value table's names are given (see below); the other
+' named values (table, column, key, message and caption names) are plain stand-ins holding an empty
+' value (0, "" or False).
 ' The layout rows (MasterDetail_20B, read as XMLStructureMas_20B): Children 1 opens the element
 ' ElementName (tWebGrid), 2 closes it (tNormal), 3 writes it; its DataType 1 writes SchemeName as it
 ' stands, 2 the value saved under the name SchemeName (Seq) in the table MasterNamespace (Form20BData),
