@@ -5316,9 +5316,36 @@ INSERT INTO [XMLMGT7] ([Prefix], [Visible], [orderno], [DataRefType], [DataRef1]
   ('RegisteredOffice', 2, 3, 2, 'MGT7Data', 'RegisteredOffice'),
   ('Email', 2, 4, 2, 'MGT7Data', 'Email'),
   ('FinancialYearFrom', 2, 5, 2, 'MGT7Data', 'FinancialYearFrom'),
-  ('FinancialYearTo', 2, 6, 2, 'MGT7Data', 'FinancialYearTo');
+  ('FinancialYearTo', 2, 6, 2, 'MGT7Data', 'FinancialYearTo'),
+  ('NoOfAuthorisedShares', 2, 7, 2, 'MGT7Data', 'NoOfAuthorisedShares'),
+  ('EquityShare1_AuthorisedCapital', 2, 8, 2, 'MGT7Data', 'EquityShare1_AuthorisedCapital'),
+  ('EquityShare2_AuthorisedCapital', 2, 9, 2, 'MGT7Data', 'EquityShare2_AuthorisedCapital'),
+  ('EquityShare3_AuthorisedCapital', 2, 10, 2, 'MGT7Data', 'EquityShare3_AuthorisedCapital'),
+  ('EquityShare1_IssuedCapital', 2, 11, 2, 'MGT7Data', 'EquityShare1_IssuedCapital'),
+  ('EquityShare2_IssuedCapital', 2, 12, 2, 'MGT7Data', 'EquityShare2_IssuedCapital'),
+  ('EquityShare3_IssuedCapital', 2, 13, 2, 'MGT7Data', 'EquityShare3_IssuedCapital'),
+  ('EquityShare1_SubscribedPaidupCapital', 2, 14, 2, 'MGT7Data', 'EquityShare1_SubscribedPaidupCapital'),
+  ('EquityShare2_SubscribedPaidupCapital', 2, 15, 2, 'MGT7Data', 'EquityShare2_SubscribedPaidupCapital'),
+  ('EquityShare3_SubscribedPaidupCapital', 2, 16, 2, 'MGT7Data', 'EquityShare3_SubscribedPaidupCapital'),
+  ('EquityShare4_SubscribedPaidupCapital', 2, 17, 2, 'MGT7Data', 'EquityShare4_SubscribedPaidupCapital'),
+  ('EquityShare5_SubscribedPaidupCapital', 2, 18, 2, 'MGT7Data', 'EquityShare5_SubscribedPaidupCapital'),
+  ('EquityShare6_SubscribedPaidupCapital', 2, 19, 2, 'MGT7Data', 'EquityShare6_SubscribedPaidupCapital'),
+  ('EquityShare7_SubscribedPaidupCapital', 2, 20, 2, 'MGT7Data', 'EquityShare7_SubscribedPaidupCapital'),
+  ('PreferenceShare1_CallsInArrears', 2, 21, 2, 'MGT7Data', 'PreferenceShare1_CallsInArrears'),
+  ('PreferenceShare2_CallsInArrears', 2, 22, 2, 'MGT7Data', 'PreferenceShare2_CallsInArrears'),
+  ('PreferenceShare3_CallsInArrears', 2, 23, 2, 'MGT7Data', 'PreferenceShare3_CallsInArrears'),
+  ('PreferenceShare1_CallsPaid', 2, 24, 2, 'MGT7Data', 'PreferenceShare1_CallsPaid'),
+  ('PreferenceShare2_CallsPaid', 2, 25, 2, 'MGT7Data', 'PreferenceShare2_CallsPaid'),
+  ('PreferenceShare3_CallsPaid', 2, 26, 2, 'MGT7Data', 'PreferenceShare3_CallsPaid'),
+  ('PreferenceShare1_TotalConsisting', 2, 27, 2, 'MGT7Data', 'PreferenceShare1_TotalConsisting'),
+  ('PreferenceShare2_TotalConsisting', 2, 28, 2, 'MGT7Data', 'PreferenceShare2_TotalConsisting'),
+  ('PreferenceShare3_TotalConsisting', 2, 29, 2, 'MGT7Data', 'PreferenceShare3_TotalConsisting'),
+  ('PreferenceShare1_SharesToBeIssued', 2, 30, 2, 'MGT7Data', 'PreferenceShare1_SharesToBeIssued'),
+  ('PreferenceShare2_SharesToBeIssued', 2, 31, 2, 'MGT7Data', 'PreferenceShare2_SharesToBeIssued'),
+  ('PreferenceShare3_SharesToBeIssued', 2, 32, 2, 'MGT7Data', 'PreferenceShare3_SharesToBeIssued');
 -- The values the MGT-7 XML writes (read as MGT7Data for the company and year): the company master's CIN,
--- name, registered office and e-mail, and the financial year's first and last day.
+-- name, registered office and e-mail, the financial year's first and last day, and the share capital
+-- figures saved for the year on the MGT-7 share capital screen (frmMGT7, by TagId).
 CREATE VIEW [MGT7Data] AS
   SELECT c.[id] AS [CompanyId], NULL AS [Fyear], 'CIN' AS [Prefix], m.[CompanyCIN] AS [DataValue] FROM [comaster] c LEFT JOIN [tblCompanyMaster] m ON m.[Id] = c.[id]
   UNION ALL SELECT [id], NULL, 'CompanyName', [CompanyName] FROM [comaster]
@@ -5326,7 +5353,8 @@ CREATE VIEW [MGT7Data] AS
     FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID]
   UNION ALL SELECT r.[CompanyMasterId], NULL, 'Email', a.[email] FROM [tblCompanyRegOffAdd] r INNER JOIN [tblAddress] a ON a.[Id] = r.[AddressID]
   UNION ALL SELECT NULL, [id], 'FinancialYearFrom', date([id] || '-04-01') FROM [YearMaster] WHERE [name] = 'From Date'
-  UNION ALL SELECT NULL, [id], 'FinancialYearTo', date(([id] + 1) || '-03-31') FROM [YearMaster] WHERE [name] = 'From Date';
+  UNION ALL SELECT NULL, [id], 'FinancialYearTo', date(([id] + 1) || '-03-31') FROM [YearMaster] WHERE [name] = 'From Date'
+  UNION ALL SELECT NULL, [Fyear], [TagId], [DataInput] FROM [frmMGT7] WHERE IFNULL([IsDeleted], 0) = 0;
 -- The Form 20B XML layout that cls_Generatexml_Form20B walks in table order (read as XMLStructureMas_20B):
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value DataType 2 takes from
 -- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text).

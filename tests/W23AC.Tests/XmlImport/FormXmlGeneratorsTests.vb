@@ -147,6 +147,15 @@ Namespace XmlImport
 
         <Fact>
         Public Sub MGT7XmlHoldsTheCompanysSavedValuesForTheYear()
+            ' A share capital figure saved for the year on the MGT-7 share capital screen (M9:462).
+            Dim capital As New Frm_Share_Capital
+            m_UnderTest.Add(capital)
+            capital.Sendopetion()
+            capital.Show()
+            Pump()
+            Field(Of TextBox)(capital, "txtNoofAuthorised_D1").Text = "1000"
+            Field(Of Button)(capital, "BtnSave").PerformClick()
+            Pump(800)
             ' As M9:585 opens it (OpenFormMGT7), past its adoption question.
             Dim frm As New Frm_genrateMGT7
             m_UnderTest.Add(frm)
@@ -162,6 +171,7 @@ Namespace XmlImport
             Assert.Equal("Acme Private Limited", value("CompanyName"))
             Assert.Equal("2023-04-01", value("FinancialYearFrom"))
             Assert.Equal("2024-03-31", value("FinancialYearTo"))
+            Assert.Equal("1000", value("NoOfAuthorisedShares"))
         End Sub
     End Class
 End Namespace
