@@ -5357,7 +5357,8 @@ CREATE VIEW [MGT7Data] AS
   UNION ALL SELECT NULL, [Fyear], [TagId], [DataInput] FROM [frmMGT7] WHERE IFNULL([IsDeleted], 0) = 0;
 -- The Form 20B XML layout that cls_Generatexml_Form20B walks in table order (read as XMLStructureMas_20B):
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value DataType 2 takes from
--- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text).
+-- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text): the company, the year and
+-- the share capital totals saved for the year on the MGT-7 share capital screen.
 INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
   ('Form20B', '1', NULL, NULL, NULL, NULL, 1),
   ('CIN', '3', '2', 'Form20BData', 'CIN', '3', 2),
@@ -5365,7 +5366,11 @@ INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNa
   ('RegisteredOffice', '3', '2', 'Form20BData', 'RegisteredOffice', '3', 4),
   ('FinancialYearFrom', '3', '2', 'Form20BData', 'FinancialYearFrom', '3', 5),
   ('FinancialYearTo', '3', '2', 'Form20BData', 'FinancialYearTo', '3', 6),
-  ('Form20B', '2', NULL, NULL, NULL, NULL, 7);
+  ('NoOfAuthorisedShares', '3', '2', 'Form20BData', 'NoOfAuthorisedShares', '3', 7),
+  ('AuthorisedCapital', '3', '2', 'Form20BData', 'EquityShare2_AuthorisedCapital', '3', 8),
+  ('IssuedCapital', '3', '2', 'Form20BData', 'EquityShare3_IssuedCapital', '3', 9),
+  ('SubscribedCapital', '3', '2', 'Form20BData', 'EquityShare4_SubscribedPaidupCapital', '3', 10),
+  ('Form20B', '2', NULL, NULL, NULL, NULL, 11);
 -- The values the Form 20B XML writes (read as Form20BData for the company and year): those the MGT-7 XML
 -- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name).
 CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]

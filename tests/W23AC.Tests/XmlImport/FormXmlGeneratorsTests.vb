@@ -128,6 +128,15 @@ Namespace XmlImport
 
         <Fact>
         Public Sub Form20BXmlHoldsTheCompanysSavedValuesForTheYear()
+            ' The authorised capital saved for the year on the MGT-7 share capital screen (M9:462).
+            Dim capital As New Frm_Share_Capital
+            m_UnderTest.Add(capital)
+            capital.Sendopetion()
+            capital.Show()
+            Pump()
+            Field(Of TextBox)(capital, "txtShare_Capital_Total_D3").Text = "500000"
+            Field(Of Button)(capital, "BtnSave").PerformClick()
+            Pump(800)
             ' As M6:298 opens the screen; its Generate (Gen_btnApprove) runs the writer for the year it was opened for.
             Dim frm As New frm_XMLGen20B
             m_UnderTest.Add(frm)
@@ -143,6 +152,7 @@ Namespace XmlImport
             Assert.Equal("U12345MH2010PTC123456", xml.Element("CIN").Value)
             Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
             Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)
+            Assert.Equal("500000", xml.Element("AuthorisedCapital").Value)
         End Sub
 
         <Fact>
