@@ -512,6 +512,8 @@ Partial Public Class frm_Form8
     ''' save_btton, and both paths use form8_bll.
     ''' </summary>
     Private Sub save_grid_fp_8_details_of_cmp_doc() Handles btn_part8_company_docs_save.Click
+        ' The button's own click stages on a business object of its own when no save has made one.
+        If form8_bll Is Nothing Then form8_bll = New W23ACBLL.Form8_BLL
 
         ' Bounds come from the document grid's Rows.Count at call time, on the same pattern as the
         ' rank-holder loop.
