@@ -412,6 +412,10 @@ Public Class Form17_DALC
         Try
             If objcon.Open Then
                 objcmd = New OleDbCommand
+                ' The chosen form's saved rows under the names the XML writer reads (view Form17_CHG4).
+                objcmd.Parameters.Add(New OleDbParameter("ID", ID_tbl2))
+                alstOLEDBQueries.Add("select * from Form17_CHG4 where Com_ID = ?")
+                alstOLEDBQueries_ColNames.Add("Form17_CHG4")
 
                 ' Table and column-set names come from shared ConClass members, so these queries
                 ' follow whatever names ConClass holds.

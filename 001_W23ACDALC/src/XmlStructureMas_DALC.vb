@@ -398,6 +398,9 @@ Public Class XmlStructureMas_DALC
 #End Region
                 cmd = New Data.OleDb.OleDbCommand
 
+                ' The Form 17 XML layout, under the name the XML writer reads.
+                arrtbl.Add("select * from XML_Structure_MAS_CHG4")
+                arrcol.Add("XML_Structure_MAS")
                 ' The CHG4 structure read comes first in the lists, so it is the first pairing
                 ' GetDataSet receives.
                 arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_CHG4 ")

@@ -620,7 +620,7 @@ Partial Public Class XmlStructureMas_BLL
     End Function
 
     ''' <summary>
-    ''' Takes two tables from the CHG4 set for Fyear: TempData_form_chg4 and TempData_Form17.
+    ''' Takes two tables from the CHG4 set for Fyear: XML_Structure_MAS (the Form 17 XML layout) and TempData_Form17.
     ''' Each is copied independently when present.
     ''' </summary>
     Public Function GetData_XmlStructure_FormCHG4(ByVal Fyear As Integer) As DataSet
@@ -633,10 +633,10 @@ Partial Public Class XmlStructureMas_BLL
                 dset_FormCHG4 = RemotClass_Obj.GetData_XmlStructure_FormCHG4(Fyear)
 
                 If dset_FormCHG4 IsNot Nothing Then
-                    If dset_FormCHG4.Tables("TempData_form_chg4") IsNot Nothing Then
+                    If dset_FormCHG4.Tables("XML_Structure_MAS") IsNot Nothing Then
                         ' The name NewTable can be declared again in the next block because
                         ' each Dim is scoped to its own If block.
-                        Dim NewTable As DataTable = dset_FormCHG4.Tables("TempData_form_chg4").Copy
+                        Dim NewTable As DataTable = dset_FormCHG4.Tables("XML_Structure_MAS").Copy
                         NewTable.AcceptChanges()
                         ds.Tables.Add(NewTable)
                         ds.AcceptChanges()

@@ -1,7 +1,7 @@
 ' More members that cls_GenerateXML_FormCHG4 uses and no piece declares, written from their callers.
-' EC is an XML tag piece the code hides (like SO, EOT in the GapsP2 piece): a plain stand-in holding "".
+' EC ends a tag (like SC in the GapsP2 piece).
 Partial Public Class cls_GenerateXML_FormCHG4
-    Private Const EC As String = ""
+    Private Const EC As String = ">"
 
     ''' <summary>The company's pin code as text (empty when none is stored).</summary>
     Private Shared Function FillPinCodes(ByVal pin As Object) As String

@@ -79,12 +79,12 @@ Public Class cls_GenerateXML_FormCHG4
     End Sub
 
     ''' <summary>
-    ''' Loads the data through GetData, so it must be called before GenerateXml. The error count is
-    ''' converted to Boolean, giving True when the list holds any entry and False when it is empty.
+    ''' Loads the data through GetData, so it must be called before GenerateXml. True when the error
+    ''' list is empty.
     ''' </summary>
     Public Function Validate() As Boolean
         GetData()
-        Return mdl_ErrorSummary.Count
+        Return mdl_ErrorSummary.Count = 0
     End Function
 
     ''' <summary>
@@ -291,10 +291,10 @@ Public Class cls_GenerateXML_FormCHG4
     ''' skipped.
     ''' </summary>
     Public Sub GenerateXml(ByVal PdfPath As String)
-        mdl_XBRL.Append("<xbrli:xbrl>")
+        mdl_XBRL.Append("<xbrli:xbrl xmlns:xbrli=""http://www.xbrl.org/2003/instance"">")
         If Not mds_XMLStructure Is Nothing Then
-            If Not mds_XMLStructure.Tables(0) Is Nothing Then
-                For Each _dr As DataRow In mds_XMLStructure.Tables(0).Rows
+            If Not mds_XMLStructure.Tables("XML_Structure_MAS") Is Nothing Then
+                For Each _dr As DataRow In mds_XMLStructure.Tables("XML_Structure_MAS").Rows
                     If NullToValue(_dr("ATTRIBUTE_ID")) = 1 Then
 
                         mdl_XBRL.Append("<" & String.Concat(GCN, ":") & NullToString(_dr("ATTRIBUTE_VAL")).Trim)
@@ -330,6 +330,7 @@ Public Class cls_GenerateXML_FormCHG4
                 Next
             End If
         End If
+        mdl_XBRL.Append("</xbrli:xbrl>")
         ' Writes the accumulated text to the given path and replaces any existing file there.
         File.WriteAllText(PdfPath, mdl_XBRL.ToString)
     End Sub

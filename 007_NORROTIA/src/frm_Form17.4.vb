@@ -309,12 +309,13 @@ Partial Public Class frm_Form17
         ' The timestamp in DateAndTimeFormat gives each generation its own temporary file name
         ' under TempDoc.
         Dim strNewfilename As String = System.Windows.Forms.Application.StartupPath & "\TempDoc\XBRLFile " + DateTime.Now.ToString(DateAndTimeFormat) + FileNAMExmlXTN
+        Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & "\TempDoc")
         Dim ValidationError As Boolean
         Application.DoEvents()
         Dim form As New frm_wait
         form.Show()
         Application.DoEvents()
-        Dim objCommonHtmlToXML As New cls_GenerateXML_FormCHG4(FormType, primarykey)
+        Dim objCommonHtmlToXML As New cls_GenerateXML_FormCHG4(A.dy.GetFyear(), primarykey)
         ValidationError = objCommonHtmlToXML.Validate()
 
         If ValidationError = True Then

@@ -68,7 +68,8 @@ Partial Class frm_Form17
     End Class
     Private SharedCOMPANY_ID As Object
     Private SharedUID As Object
-    Private TOCXBRLLOCATION_COMMON As Object
+    ' The PDF form the generated XML fills (shipped under Template).
+    Private Const TOCXBRLLOCATION_COMMON As String = "\Template\Form17CHG4.pdf"
     Private Const Tab_AdCode As String = "Tab_AdCode"
     Private Const Tab_Chartedas As String = "Tab_Chartedas"
     Private Const Tab_InvestorType As String = "Tab_InvestorType"

@@ -5286,3 +5286,21 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
+-- h33
+-- The Form 17 (CHG-4) XML layout that cls_GenerateXML_FormCHG4 walks in table order: ATTRIBUTE_ID 1 opens
+-- the element ATTRIBUTE_VAL, 2 closes it, 3 writes it with the value saved on the screen under the label
+-- name Form17VariableName (XBRL_ELEMENT_TYPE 1, read from Form17_CHG4; Form17VariableType 2 text, 4 date).
+CREATE TABLE [XML_Structure_MAS_CHG4] ([ELEMENT_VAL] INTEGER PRIMARY KEY AUTOINCREMENT, [ATTRIBUTE_ID] INT DEFAULT 0, [ATTRIBUTE_VAL] TEXT COLLATE NOCASE,
+  [ADD_ATTRIBUTE] INT DEFAULT 0, [ADD_ADTRIBUTE_VAL] TEXT COLLATE NOCASE, [XBRL_ELEMENT_TYPE] INT DEFAULT 0, [Form17EntityTableName] TEXT COLLATE NOCASE,
+  [Form17VariableName] TEXT COLLATE NOCASE, [Form17VariableType] INT DEFAULT 0, [FieldNameForDataField] TEXT COLLATE NOCASE);
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL]) VALUES (1, 'Form17');
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL], [XBRL_ELEMENT_TYPE], [Form17EntityTableName], [Form17VariableName], [Form17VariableType])
+  WITH c(Seq, Name, Kind) AS (VALUES (1, 'BCIN', 2), (2, 'FinYear', 4), (3, 'filatlrn', 4), (4, 'dateofapointmnt', 4), (5, 'audfilatlrn', 4),
+    (6, 'DIN', 2), (7, 'dinnwords', 2), (8, 'spacein', 2), (9, 'apprvadhs', 2), (10, 'FY', 2), (11, 'dtedadhsn', 2), (12, 'ssgdadhsn', 2),
+    (13, 'dfilatlrn', 2), (14, 'autosufidcl', 2), (15, 'FinadvisCIN', 2), (16, 'finadvisName', 2), (17, 'Financialadviseraddress', 2), (18, 'FinadvisEmail', 2))
+  SELECT 3, Name, 1, 'Form17_CHG4', Name, Kind FROM c ORDER BY Seq;
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL]) VALUES (2, 'Form17');
+-- The rows saved on the Form 17 screen as that writer reads them: Com_ID the form's id, EQUIP_NO the label
+-- name, the value as text, number and whole number.
+CREATE VIEW [Form17_CHG4] AS SELECT CAST([FlagN1] AS INTEGER) AS [Com_ID], [ElementName] AS [EQUIP_NO], [DataInput] AS [VALUE_CHAR],
+  CAST([DataInput] AS REAL) AS [VALUE_AMOUNT], CAST([DataInput] AS INTEGER) AS [VALUE_INT], [FYear] AS [F_YEAR] FROM [tbl_Form17];
