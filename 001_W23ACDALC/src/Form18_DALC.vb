@@ -360,6 +360,10 @@ Public Class Form18_DALC
         Try
             If objCon.Open Then
                 cmd = New OleDb.OleDbCommand
+                ' The chosen form's saved answers under the names the INC-22 writer reads (view FORM22_INC).
+                cmd.Parameters.Add(New OleDb.OleDbParameter("ID", ID_tbl2))
+                select_condition.Add("select * from FORM22_INC where FlagN1 = ?")
+                CommonCondition.Add("FORM22_INC")
                 'Add Select Condition Through ArrayList 
                 select_condition.Add("SUM")
                 ' The two lists are filled in step, so each entry in select_condition lines up by

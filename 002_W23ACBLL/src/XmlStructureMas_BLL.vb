@@ -930,8 +930,8 @@ Partial Public Class XmlStructureMas_BLL
     End Function
 
     ''' <summary>
-    ''' Takes up to four tables from the INC22 set for Fyear, in this order: TempData_formINC22,
-    ''' CodeDescMaster_Table_form17, TempData_form18_district and TempData_Form18_Roc. The last
+    ''' Takes up to four tables from the INC22 set for Fyear, in this order: the two layouts
+    ''' XMLStructureMas_INC22 and XMLStructureMasIFSC_INC22, TempData_form18_district and TempData_Form18_Roc. The last
     ''' two share their names with the tables returned by the District and Form18_Roc methods.
     ''' </summary>
     Public Function GetData_XmlStructure_FormINC22(ByVal Fyear As Integer) As DataSet
@@ -948,9 +948,9 @@ Partial Public Class XmlStructureMas_BLL
                     ' present, TempData_formINC22 sits at index N. If that table is missing,
                     ' CodeDescMaster_Table_form17 moves to N. Callers should therefore look
                     ' tables up by name.
-                    If dset_FormINC22.Tables("TempData_formINC22") IsNot Nothing Then
+                    If dset_FormINC22.Tables("XMLStructureMas_INC22") IsNot Nothing Then
 
-                        Dim newBtableForm20 As DataTable = dset_FormINC22.Tables("TempData_formINC22").Copy
+                        Dim newBtableForm20 As DataTable = dset_FormINC22.Tables("XMLStructureMas_INC22").Copy
                         newBtableForm20.AcceptChanges()
                         ds.Tables.Add(newBtableForm20)
                         ds.AcceptChanges()
@@ -958,8 +958,8 @@ Partial Public Class XmlStructureMas_BLL
 
 
                     ' Each block below runs whether or not the earlier tables were found.
-                    If dset_FormINC22.Tables("CodeDescMaster_Table_form17") IsNot Nothing Then
-                        Dim newBtableForm20 As DataTable = dset_FormINC22.Tables("CodeDescMaster_Table_form17").Copy
+                    If dset_FormINC22.Tables("XMLStructureMasIFSC_INC22") IsNot Nothing Then
+                        Dim newBtableForm20 As DataTable = dset_FormINC22.Tables("XMLStructureMasIFSC_INC22").Copy
                         newBtableForm20.AcceptChanges()
                         ds.Tables.Add(newBtableForm20)
                         ds.AcceptChanges()

@@ -19,7 +19,8 @@ Partial Class cls_GenerateXML_FormINC22
         If args.Length = 0 OrElse args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return ""
         Return CStr(args(0))
     End Function
-    Friend cnst_Tab_FORM22_INC As Object
+    ' The saved answers of the form (view FORM22_INC: FIELDCODE_242185 the label's name, VALUE_38009 the value).
+    Friend cnst_Tab_FORM22_INC As Object = "FORM22_INC"
     Friend cnst_DataType_String As Object = "String"
     Friend cnst_Tab_Form18 As Object
     Friend cnst_str_Value_38009 As Object
@@ -30,15 +31,18 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_lineend As Object = ">"
     Friend cnst_Tab_Address As Object
     Friend cnst_str_Designation As Object
-    Friend cnst_str_ElementFlag As Object
-    Friend cnst_cnst_str_VALUEINTorSTRING As Object
-    Friend cnst_str_ReportFieldCode As Object
+    ' The layout's columns as XmlStructureMas_DALC reads them from MasterDetail_INC_22 / MasterDetailIFSC_INC_22:
+    ' Children 1 opens, 4 closes, 2 writes an element; DataType the value's source; SchemeName and MasterNamespace
+    ' the table and field code it is read under; WidthPattern its kind; Mandatory 1 writes Attibutes in the tag.
+    Friend cnst_str_ElementFlag As Object = "Children"
+    Friend cnst_cnst_str_VALUEINTorSTRING As Object = "DataType"
+    Friend cnst_str_ReportFieldCode As Object = "MasterNamespace"
     Friend cnst_str_Comma As Object
     Friend cnst_SPACE As Object = " "
     Friend cnst_Filter_Jurisdiction As Object
     Friend cnst_linestart As Object = "<"
-    Friend cnst_str_FLAG_FOR_ATTRIBUTE As Object
-    Friend cnst_str_FOR_ATTRIBUTE As Object
+    Friend cnst_str_FLAG_FOR_ATTRIBUTE As Object = "Mandatory"
+    Friend cnst_str_FOR_ATTRIBUTE As Object = "Attibutes"
     Friend cnst_EndLineStart As Object = "</"
     Friend cnst_Tab_AddressMaster As Object
     Friend cnst_str_AddressID As Object
@@ -46,7 +50,7 @@ Partial Class cls_GenerateXML_FormINC22
     Friend cnst_Filter_Person As Object
     Friend cnst_str_Desig_1 As Object
     Friend cnst_Tab_Description_Master As Object
-    Friend cnst_DataType_Decimal As Object
+    Friend cnst_DataType_Decimal As Object = "Decimal"
     Friend cnst_str_ASSESSOR_PAN As Object
     Friend cnst_str_Flat_or_Door_or_Block_no As Object
     Friend cnst_str_Road_Street_PO_Area_Location As Object
@@ -67,8 +71,8 @@ Partial Class cls_GenerateXML_FormINC22
     End Function
     ' The element templates of the two layouts, as XmlStructureMas_DALC.GetData_XmlStructure_FormINC22 names them.
     Friend cnst_Tab_FormXML22_New As Object = "XMLStructureMas_INC22"
-    Friend cnst_str_MasterTableCode As Object
-    Friend cnst_str_ValueType As Object
+    Friend cnst_str_MasterTableCode As Object = "SchemeName"
+    Friend cnst_str_ValueType As Object = "WidthPattern"
     Friend cnst_Tab_FormXML22_Existing As Object = "XMLStructureMasIFSC_INC22"
     Friend NotInheritable Class cnst_str_TDS_NAME
         Public Shared Trim As Object

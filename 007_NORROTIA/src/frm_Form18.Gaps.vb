@@ -114,36 +114,37 @@ Partial Class frm_Form18
     Private d_lab_value As String = ""
     Private ic_1 As String = ""
     Private ic_2 As String = ""
-    Friend WithEvents lb_006 As New Label
-    Friend WithEvents lb_007 As New Label
-    Friend WithEvents lb_008 As New Label
-    Friend WithEvents lb_009_1 As New Label
-    Friend WithEvents lb_010 As New Label
-    Friend WithEvents lb_011 As New Label
-    Friend WithEvents lb_012 As New Label
-    Friend WithEvents lb_013 As New Label
-    Friend WithEvents lb_014 As New Label
-    Friend WithEvents lb_015 As New Label
-    Friend WithEvents lb_016 As New Label
-    Friend WithEvents lb_017 As New Label
-    Friend WithEvents lb_018 As New Label
-    Friend WithEvents lb_019 As New Label
-    Friend WithEvents lb_020 As New Label
-    Friend WithEvents lb_021 As New Label
-    Friend WithEvents lb_022 As New Label
-    Friend WithEvents lb_023 As New Label
-    Friend WithEvents lb_024 As New Label
-    Friend WithEvents lb_025 As New Label
-    Friend WithEvents lb_026 As New Label
-    Friend WithEvents lb_027 As New Label
-    Friend WithEvents lb_028 As New Label
-    Friend WithEvents lb_029 As New Label
-    Friend WithEvents lb_030 As New Label
-    Friend WithEvents lb_031 As New Label
-    Friend WithEvents lb_032 As New Label
-    Friend WithEvents lb_033 As New Label
-    Friend WithEvents lb_057 As New Label
-    Friend WithEvents lb_248 As New Label
+    ' Each label's Tag is the name its answer is saved under (Form18.ElementName), which the INC-22 layout reads.
+    Friend WithEvents lb_006 As New Label With {.Tag = "006"}
+    Friend WithEvents lb_007 As New Label With {.Tag = "007"}
+    Friend WithEvents lb_008 As New Label With {.Tag = "008"}
+    Friend WithEvents lb_009_1 As New Label With {.Tag = "009_1"}
+    Friend WithEvents lb_010 As New Label With {.Tag = "010"}
+    Friend WithEvents lb_011 As New Label With {.Tag = "011"}
+    Friend WithEvents lb_012 As New Label With {.Tag = "012"}
+    Friend WithEvents lb_013 As New Label With {.Tag = "013"}
+    Friend WithEvents lb_014 As New Label With {.Tag = "014"}
+    Friend WithEvents lb_015 As New Label With {.Tag = "015"}
+    Friend WithEvents lb_016 As New Label With {.Tag = "016"}
+    Friend WithEvents lb_017 As New Label With {.Tag = "017"}
+    Friend WithEvents lb_018 As New Label With {.Tag = "018"}
+    Friend WithEvents lb_019 As New Label With {.Tag = "019"}
+    Friend WithEvents lb_020 As New Label With {.Tag = "020"}
+    Friend WithEvents lb_021 As New Label With {.Tag = "021"}
+    Friend WithEvents lb_022 As New Label With {.Tag = "022"}
+    Friend WithEvents lb_023 As New Label With {.Tag = "023"}
+    Friend WithEvents lb_024 As New Label With {.Tag = "024"}
+    Friend WithEvents lb_025 As New Label With {.Tag = "025"}
+    Friend WithEvents lb_026 As New Label With {.Tag = "026"}
+    Friend WithEvents lb_027 As New Label With {.Tag = "027"}
+    Friend WithEvents lb_028 As New Label With {.Tag = "028"}
+    Friend WithEvents lb_029 As New Label With {.Tag = "029"}
+    Friend WithEvents lb_030 As New Label With {.Tag = "030"}
+    Friend WithEvents lb_031 As New Label With {.Tag = "031"}
+    Friend WithEvents lb_032 As New Label With {.Tag = "032"}
+    Friend WithEvents lb_033 As New Label With {.Tag = "033"}
+    Friend WithEvents lb_057 As New Label With {.Tag = "057"}
+    Friend WithEvents lb_248 As New Label With {.Tag = "248"}
     Private msg_cap As String = ""
     Private Const n_int As Integer = 2
     Private Const nnc_int As Integer = 4

@@ -5304,3 +5304,18 @@ INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL]) VALUES (2
 -- name, the value as text, number and whole number.
 CREATE VIEW [Form17_CHG4] AS SELECT CAST([FlagN1] AS INTEGER) AS [Com_ID], [ElementName] AS [EQUIP_NO], [DataInput] AS [VALUE_CHAR],
   CAST([DataInput] AS REAL) AS [VALUE_AMOUNT], CAST([DataInput] AS INTEGER) AS [VALUE_INT], [FYear] AS [F_YEAR] FROM [tbl_Form17];
+-- The Form 18 (INC-22) XML layouts that cls_GenerateXML_FormINC22 walks in table order (new and existing
+-- office): Children 1 opens the element, 4 closes it, 2 writes it with the answer saved under the label's
+-- name MasterNamespace (DataType 2: read from the table SchemeName; WidthPattern 3 as text, 4 as a date).
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children]) VALUES ('Form18', '1');
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern])
+  WITH c(Seq, Code, Kind) AS (VALUES (1, '006', 4), (2, '007', 4), (3, '008', 4), (4, '009_1', 3), (5, '057', 3), (6, '248', 3),
+    (7, '010', 3), (8, '011', 3), (9, '012', 3), (10, '013', 3), (11, '014', 3), (12, '015', 3), (13, '016', 3), (14, '017', 3),
+    (15, '018', 3), (16, '019', 3), (17, '020', 3), (18, '021', 3), (19, '022', 3), (20, '023', 3), (21, '024', 3), (22, '025', 3),
+    (23, '026', 3), (24, '027', 3), (25, '028', 3), (26, '029', 3), (27, '030', 3), (28, '031', 3), (29, '032', 3), (30, '033', 3))
+  SELECT 'Field' || Code, '2', '2', 'FORM22_INC', Code, Kind FROM c ORDER BY Seq;
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children]) VALUES ('Form18', '4');
+INSERT INTO [MasterDetailIFSC_INC_22] ([ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern])
+  SELECT [ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern] FROM [MasterDetail_INC_22] ORDER BY [id];
+-- The answers saved on the Form 18 screen as that writer reads them: the form's id, the label's name, the value.
+CREATE VIEW [FORM22_INC] AS SELECT [ID], CAST([FlagN1] AS INTEGER) AS [FlagN1], [ElementName] AS [FIELDCODE_242185], [DataInput] AS [VALUE_38009] FROM [Form18];

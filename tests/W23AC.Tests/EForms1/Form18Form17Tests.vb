@@ -9,6 +9,46 @@ Namespace EForms1
         Inherits EFormsHarness
 
         <Fact>
+        Public Sub Form18GenerateWritesTheSavedAnswersIntoTheLayout()
+            ' Saved as the screen's save (hqe) stages its answers: its own Save stops on the hidden pass value of aaqq.
+            Dim bll As New W23ACBLL.Form18_BLL
+            For Each answer In {New String() {"006", CStr(WebControlCS.UtilHelper.DateToNumber(New Date(2020, 5, 1)))}, New String() {"018", "Acme House"}}
+                bll.Data_Form18.ID = 0
+                bll.Data_Form18.ElementName = answer(0)
+                bll.Data_Form18.DataInput = answer(1)
+                bll.AddForm18List()
+            Next
+            bll.Data_Form18_2.ID = 0
+            bll.AddForm18_2_List()
+            Dim wex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim id = bll.Insert(1, wex)
+            Assert.True(id > 0, wex.Message)
+
+            ' Opened as the chooser's Update opens a saved form.
+            Dim frm As New frm_Form18
+            m_UnderTest.Add(frm)
+            frm.Sendoption("", id)
+            frm.MdiParent = Main
+            frm.Show()
+            Pump()
+            Dim before = Directory.GetDirectories(Application.StartupPath, "Tempfolder*").ToList()
+            Field(Of RadioButton)(frm, "rad_new").Checked = True
+            Field(Of Button)(frm, "btn_Generate").PerformClick()
+            Pump(3000)
+            Dim made = Directory.GetDirectories(Application.StartupPath, "Tempfolder*").Except(before).ToList()
+            Try
+                Dim xml = File.ReadAllText(Path.Combine(made.Single(), "Form18INC221PDF.pdf"))
+                Assert.Contains("<Form18><Field006>2020-05-01</Field006><Field007></Field007>", xml)
+                Assert.Contains("<Field018>Acme House</Field018>", xml)
+                Assert.EndsWith("<Field033></Field033></Form18>", xml)
+            Finally
+                For Each d In made
+                    Directory.Delete(d, True)
+                Next
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub Form17XmlHoldsTheSavedValues()
             Launch(Main, "ITRRIT_Form17")
             Dim frm = Opened(Of frm_Form17)()
