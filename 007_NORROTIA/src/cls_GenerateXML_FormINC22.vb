@@ -571,11 +571,10 @@ Public Class cls_GenerateXML_FormINC22
     ''' </summary>
     Public Sub GenerateXml_New(ByVal PdfPath As String)
 
-        ' The output always begins with this CDATA opener, even when no template rows exist.
-        lsb_XML = lsb_XML.Append("<![CDATA[")
+        ' The file is the XML document the PDF's form is filled from (Createpdf), so it opens with the
+        ' layout's first element, not a CDATA opener that nothing closes.
 
-        ' If Validate was not called, lds_Master is Nothing and the file is written with the
-        ' prefix alone.
+        ' If Validate was not called, lds_Master is Nothing and the file is written empty.
         If Not lds_Master Is Nothing Then
             If Not lds_Master.Tables(cnst_Tab_FormXML22_New) Is Nothing Then
                 For Each ldr As DataRow In lds_Master.Tables(cnst_Tab_FormXML22_New).Rows
@@ -642,7 +641,6 @@ Public Class cls_GenerateXML_FormINC22
     Public Sub GenerateXml_Existing(ByVal PdfPath As String)
         ' Appends to the same shared buffer as GenerateXml_New, so running both on one instance
         ' puts both outputs in this file.
-        lsb_XML = lsb_XML.Append("<![CDATA[")
         If Not lds_Master Is Nothing Then
             If Not lds_Master.Tables(cnst_Tab_FormXML22_Existing) Is Nothing Then
                 ' Rows are emitted in stored order; the template must pair each flag 1 row with a

@@ -357,8 +357,8 @@ Partial Public Class frm_Form17
     End Sub
 
     ''' <summary>
-    ''' Reads the template at OldPath and stamps a copy into path in append mode (the final True),
-    ''' so the template itself is never written. It then loads the XFA data from xmlpath and
+    ''' Reads the template at OldPath and stamps a whole copy into path (not in append mode, which
+    ''' can't flatten), so the template itself is never written. It then loads the XFA data from xmlpath and
     ''' flattens the form. A null version character keeps the template's PDF version.
     ''' </summary>
     Private Sub FillForm17(ByVal OldPath As String, ByVal path As String, ByVal xmlpath As String)
@@ -366,7 +366,7 @@ Partial Public Class frm_Form17
         Dim appearance As Char = CType(vbNullChar, Char)
 
         Try
-            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, True)
+            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, False)
             Dim fields As AcroFields = stamper.AcroFields
             Dim xfa As XfaForm
             xfa = fields.Xfa

@@ -38,9 +38,13 @@ Namespace EForms1
             Dim made = Directory.GetDirectories(Application.StartupPath, "Tempfolder*").Except(before).ToList()
             Try
                 Dim xml = File.ReadAllText(Path.Combine(made.Single(), "Form18INC221PDF.pdf"))
-                Assert.Contains("<Form18><Field006>2020-05-01</Field006><Field007></Field007>", xml)
-                Assert.Contains("<Field018>Acme House</Field018>", xml)
-                Assert.EndsWith("<Field033></Field033></Form18>", xml)
+                ' One XML document, which the PDF's form is filled from.
+                Dim doc As New XmlDocument
+                doc.LoadXml(xml)
+                Assert.Equal("Form18", doc.DocumentElement.Name)
+                Assert.Equal("2020-05-01", doc.DocumentElement("Field006").InnerText)
+                Assert.Equal("Acme House", doc.DocumentElement("Field018").InnerText)
+                Assert.Equal("", doc.DocumentElement("Field033").InnerText)
             Finally
                 For Each d In made
                     Directory.Delete(d, True)
