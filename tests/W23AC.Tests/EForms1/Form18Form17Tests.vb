@@ -10,27 +10,15 @@ Namespace EForms1
 
         <Fact>
         Public Sub Form18GenerateWritesTheSavedAnswersIntoTheLayout()
-            ' Saved as the screen's save (hqe) stages its answers: its own Save stops on the hidden pass value of aaqq.
-            Dim bll As New W23ACBLL.Form18_BLL
-            For Each answer In {New String() {"006", CStr(WebControlCS.UtilHelper.DateToNumber(New Date(2020, 5, 1)))}, New String() {"018", "Acme House"}}
-                bll.Data_Form18.ID = 0
-                bll.Data_Form18.ElementName = answer(0)
-                bll.Data_Form18.DataInput = answer(1)
-                bll.AddForm18List()
-            Next
-            bll.Data_Form18_2.ID = 0
-            bll.AddForm18_2_List()
-            Dim wex = BrasatiaException.BrasatiaException.getNewObject()
-            Dim id = bll.Insert(1, wex)
-            Assert.True(id > 0, wex.Message)
-
-            ' Opened as the chooser's Update opens a saved form.
-            Dim frm As New frm_Form18
-            m_UnderTest.Add(frm)
-            frm.Sendoption("", id)
-            frm.MdiParent = Main
-            frm.Show()
+            Launch(Main, "ITRRIT_Form18")
+            Dim frm = Opened(Of frm_Form18)()
+            Field(Of DateTimePicker)(frm, "dtp_006").Value = New Date(2020, 5, 1)
+            Field(Of DateTimePicker)(frm, "dtp_006").Checked = True
+            Field(Of TextBox)(frm, "txt_018").Text = "Acme House"
+            ' The screen's save routine; its Save button's check (aaqq) passes only on a hidden value.
+            frm.GetType().GetMethod("SaveData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
             Pump()
+            Assert.Equal(1, Query("SELECT * FROM Form18 WHERE ElementName = '018' AND DataInput = 'Acme House'").Rows.Count)
             Dim before = Directory.GetDirectories(Application.StartupPath, "Tempfolder*").ToList()
             Field(Of RadioButton)(frm, "rad_new").Checked = True
             Field(Of Button)(frm, "btn_Generate").PerformClick()
