@@ -309,12 +309,13 @@ Partial Public Class frm_Form17
         ' The timestamp in DateAndTimeFormat gives each generation its own temporary file name
         ' under TempDoc.
         Dim strNewfilename As String = System.Windows.Forms.Application.StartupPath & "\TempDoc\XBRLFile " + DateTime.Now.ToString(DateAndTimeFormat) + FileNAMExmlXTN
+        Directory.CreateDirectory(System.Windows.Forms.Application.StartupPath & "\TempDoc")
         Dim ValidationError As Boolean
         Application.DoEvents()
         Dim form As New frm_wait
         form.Show()
         Application.DoEvents()
-        Dim objCommonHtmlToXML As New cls_GenerateXML_FormCHG4(FormType, primarykey)
+        Dim objCommonHtmlToXML As New cls_GenerateXML_FormCHG4(A.dy.GetFyear(), primarykey)
         ValidationError = objCommonHtmlToXML.Validate()
 
         If ValidationError = True Then
@@ -356,8 +357,8 @@ Partial Public Class frm_Form17
     End Sub
 
     ''' <summary>
-    ''' Reads the template at OldPath and stamps a copy into path in append mode (the final True),
-    ''' so the template itself is never written. It then loads the XFA data from xmlpath and
+    ''' Reads the template at OldPath and stamps a whole copy into path (not in append mode, which
+    ''' can't flatten), so the template itself is never written. It then loads the XFA data from xmlpath and
     ''' flattens the form. A null version character keeps the template's PDF version.
     ''' </summary>
     Private Sub FillForm17(ByVal OldPath As String, ByVal path As String, ByVal xmlpath As String)
@@ -365,7 +366,7 @@ Partial Public Class frm_Form17
         Dim appearance As Char = CType(vbNullChar, Char)
 
         Try
-            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, True)
+            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, False)
             Dim fields As AcroFields = stamper.AcroFields
             Dim xfa As XfaForm
             xfa = fields.Xfa

@@ -5375,3 +5375,36 @@ INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNa
 -- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name).
 CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]
   UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], [Data] FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';
+-- h33
+-- The Form 17 (CHG-4) XML layout that cls_GenerateXML_FormCHG4 walks in table order: ATTRIBUTE_ID 1 opens
+-- the element ATTRIBUTE_VAL, 2 closes it, 3 writes it with the value saved on the screen under the label
+-- name Form17VariableName (XBRL_ELEMENT_TYPE 1, read from Form17_CHG4; Form17VariableType 2 text, 4 date).
+CREATE TABLE [XML_Structure_MAS_CHG4] ([ELEMENT_VAL] INTEGER PRIMARY KEY AUTOINCREMENT, [ATTRIBUTE_ID] INT DEFAULT 0, [ATTRIBUTE_VAL] TEXT COLLATE NOCASE,
+  [ADD_ATTRIBUTE] INT DEFAULT 0, [ADD_ADTRIBUTE_VAL] TEXT COLLATE NOCASE, [XBRL_ELEMENT_TYPE] INT DEFAULT 0, [Form17EntityTableName] TEXT COLLATE NOCASE,
+  [Form17VariableName] TEXT COLLATE NOCASE, [Form17VariableType] INT DEFAULT 0, [FieldNameForDataField] TEXT COLLATE NOCASE);
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL]) VALUES (1, 'Form17');
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL], [XBRL_ELEMENT_TYPE], [Form17EntityTableName], [Form17VariableName], [Form17VariableType])
+  WITH c(Seq, Name, Kind) AS (VALUES (1, 'BCIN', 2), (2, 'FinYear', 4), (3, 'filatlrn', 4), (4, 'dateofapointmnt', 4), (5, 'audfilatlrn', 4),
+    (6, 'DIN', 2), (7, 'dinnwords', 2), (8, 'spacein', 2), (9, 'apprvadhs', 2), (10, 'FY', 2), (11, 'dtedadhsn', 2), (12, 'ssgdadhsn', 2),
+    (13, 'dfilatlrn', 2), (14, 'autosufidcl', 2), (15, 'FinadvisCIN', 2), (16, 'finadvisName', 2), (17, 'Financialadviseraddress', 2), (18, 'FinadvisEmail', 2))
+  SELECT 3, Name, 1, 'Form17_CHG4', Name, Kind FROM c ORDER BY Seq;
+INSERT INTO [XML_Structure_MAS_CHG4] ([ATTRIBUTE_ID], [ATTRIBUTE_VAL]) VALUES (2, 'Form17');
+-- The rows saved on the Form 17 screen as that writer reads them: Com_ID the form's id, EQUIP_NO the label
+-- name, the value as text, number and whole number.
+CREATE VIEW [Form17_CHG4] AS SELECT CAST([FlagN1] AS INTEGER) AS [Com_ID], [ElementName] AS [EQUIP_NO], [DataInput] AS [VALUE_CHAR],
+  CAST([DataInput] AS REAL) AS [VALUE_AMOUNT], CAST([DataInput] AS INTEGER) AS [VALUE_INT], [FYear] AS [F_YEAR] FROM [tbl_Form17];
+-- The Form 18 (INC-22) XML layouts that cls_GenerateXML_FormINC22 walks in table order (new and existing
+-- office): Children 1 opens the element, 4 closes it, 2 writes it with the answer saved under the label's
+-- name MasterNamespace (DataType 2: read from the table SchemeName; WidthPattern 3 as text, 4 as a date).
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children]) VALUES ('Form18', '1');
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern])
+  WITH c(Seq, Code, Kind) AS (VALUES (1, '006', 4), (2, '007', 4), (3, '008', 4), (4, '009_1', 3), (5, '057', 3), (6, '248', 3),
+    (7, '010', 3), (8, '011', 3), (9, '012', 3), (10, '013', 3), (11, '014', 3), (12, '015', 3), (13, '016', 3), (14, '017', 3),
+    (15, '018', 3), (16, '019', 3), (17, '020', 3), (18, '021', 3), (19, '022', 3), (20, '023', 3), (21, '024', 3), (22, '025', 3),
+    (23, '026', 3), (24, '027', 3), (25, '028', 3), (26, '029', 3), (27, '030', 3), (28, '031', 3), (29, '032', 3), (30, '033', 3))
+  SELECT 'Field' || Code, '2', '2', 'FORM22_INC', Code, Kind FROM c ORDER BY Seq;
+INSERT INTO [MasterDetail_INC_22] ([ElementName], [Children]) VALUES ('Form18', '4');
+INSERT INTO [MasterDetailIFSC_INC_22] ([ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern])
+  SELECT [ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern] FROM [MasterDetail_INC_22] ORDER BY [id];
+-- The answers saved on the Form 18 screen as that writer reads them: the form's id, the label's name, the value.
+CREATE VIEW [FORM22_INC] AS SELECT [ID], CAST([FlagN1] AS INTEGER) AS [FlagN1], [ElementName] AS [FIELDCODE_242185], [DataInput] AS [VALUE_38009] FROM [Form18];
