@@ -101,6 +101,7 @@ Partial Public Class FormINC29Nomnation
                                 (i.Tag, VariableHardCodeCase.tambahan)
         _bll.Data_FormINC.DataInput = i.Text
         _bll.Data_FormINC.TagValue = e.Tag
+        _bll.Data_FormINC.Fyear = FinYear
         _bll.AddFormINC()
     End Sub
     ''' <summary>
@@ -121,6 +122,7 @@ Partial Public Class FormINC29Nomnation
             _bll.Data_FormINC.DataInput = My.Resources.SW7
         End If
         _bll.Data_FormINC.TagValue = e.Tag
+        _bll.Data_FormINC.Fyear = FinYear
         _bll.AddFormINC()
     End Sub
     ''' <summary>
@@ -139,6 +141,7 @@ Partial Public Class FormINC29Nomnation
 
 
         _bll.Data_FormINC.TagValue = e.Tag
+        _bll.Data_FormINC.Fyear = FinYear
         _bll.AddFormINC()
     End Sub
     ''' <summary>
@@ -155,6 +158,7 @@ Partial Public Class FormINC29Nomnation
         End Try
 
         _bll.Data_FormINC.TagValue = e.Tag
+        _bll.Data_FormINC.Fyear = FinYear
         _bll.AddFormINC()
     End Sub
     ''' <summary>
@@ -170,6 +174,7 @@ Partial Public Class FormINC29Nomnation
         End If
 
         _bll.Data_FormINC.TagValue = e.Tag
+        _bll.Data_FormINC.Fyear = FinYear
         _bll.AddFormINC()
     End Sub
     ''' <summary>

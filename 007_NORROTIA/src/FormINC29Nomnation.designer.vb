@@ -710,6 +710,7 @@ Partial Class FormINC29Nomnation
         Me.Controls.Add(Me.cboNAME1)
         Me.cboNAME2 = New WebControl.WebCombo()
         Me.Controls.Add(Me.cboNAME2)
+        PlaceNominationRows()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cmb_tehsil As WebControl.WebCombo

@@ -1,5 +1,6 @@
 ' Resources the code names and no file holds, in their plainest working form: every picture is a
-' blank placeholder and every text is empty.
+' blank placeholder and every text is empty, except the stored values of a choice (SW_YES/SW_NO, SW4..SW7:
+' the first, second, third or no option), which must differ to be read back.
 Namespace My.Resources
 
     Partial Friend Module Resources
@@ -25,32 +26,32 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property SW_YES() As String
             Get
-                Return ""
+                Return "Yes"
             End Get
         End Property
         Friend ReadOnly Property SW_NO() As String
             Get
-                Return ""
+                Return "No"
             End Get
         End Property
         Friend ReadOnly Property SW4() As String
             Get
-                Return ""
+                Return "1"
             End Get
         End Property
         Friend ReadOnly Property SW5() As String
             Get
-                Return ""
+                Return "2"
             End Get
         End Property
         Friend ReadOnly Property SW6() As String
             Get
-                Return ""
+                Return "3"
             End Get
         End Property
         Friend ReadOnly Property SW7() As String
             Get
-                Return ""
+                Return "0"
             End Get
         End Property
         Friend ReadOnly Property ConfigMaxServerPath() As String
