@@ -75,8 +75,8 @@ Partial Public Class Frm_Transdetails
     Friend WithEvents PrintFile As System.Windows.Forms.Button
     ''' <summary>
     ''' Puts the form in save or update mode. Culture settings are applied first, then both ids are
-    ''' stored. An Id above zero means an existing record, so the button reads "Update". Zero or a
-    ''' negative Id gives "Save".
+    ''' stored. An Id above zero means an existing record: its transfer is loaded, and the button reads
+    ''' "Update". Zero or a negative Id gives "Save".
     ''' </summary>
     Public Sub Sendoption(ByVal Id As Integer, ByVal ApplicantId As Integer)
         Dim lngapplicantcntrlid As Object
@@ -85,6 +85,9 @@ Partial Public Class Frm_Transdetails
             ApplyCultureSettings(Me)
             lngregvalue = Id
             lngapplicantcntrlid = ApplicantId
+            ' The transfer worked on: the saved transfers, from which FillGridDetails fills the screen once its lists are loaded.
+            Tansferid = lngregvalue
+            If lngregvalue > 0 Then dt = New W23ACDALC.BaseDALC(lngcmpcd).GetData(New Dictionary(Of String, String) From {{ConstSET.TblAllot, "SELECT * FROM " & ConstSET.TblAllot}}, BrasatiaException.BrasatiaException.getNewObject())
             If lngregvalue > 0 Then
                 Me.Cmdsave1.Text = "Update"
             Else

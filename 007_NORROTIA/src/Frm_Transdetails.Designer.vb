@@ -1502,7 +1502,7 @@ Partial Class Frm_Transdetails
         Me.TxtTranName3 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TxtTranName3)
         '
-        'The transfer's entry: transferor's folio, date of transfer, number of shares, transferee
+        'The transfer's entry: transferor's folio, date of transfer, number of shares, transferee, distinctive number to
         '
         Me.lblAppNo = New System.Windows.Forms.Label()
         Me.lblAppNo.Location = New System.Drawing.Point(440, 340)
@@ -1536,6 +1536,14 @@ Partial Class Frm_Transdetails
         Me.cmbtransfreename.Location = New System.Drawing.Point(580, 430)
         Me.cmbtransfreename.Size = New System.Drawing.Size(200, 21)
         Me.cmbtransfreename.TabIndex = 104
+        Me.lblDiffentnofrm = New System.Windows.Forms.Label()
+        Me.lblDiffentnofrm.Location = New System.Drawing.Point(440, 460)
+        Me.lblDiffentnofrm.Size = New System.Drawing.Size(150, 21)
+        Me.lblDiffentnofrm.Text = "Distinctive no. to"
+        Me.Controls.Add(Me.lblDiffentnofrm)
+        Me.txtDiffentnofrm.Location = New System.Drawing.Point(580, 460)
+        Me.txtDiffentnofrm.Size = New System.Drawing.Size(200, 20)
+        Me.txtDiffentnofrm.TabIndex = 105
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -1648,6 +1656,8 @@ Partial Class Frm_Transdetails
     Friend WithEvents lbltransDate As System.Windows.Forms.Label
     Friend WithEvents lblNOsharetransfrm As System.Windows.Forms.Label
     Friend WithEvents lbltransfreename As System.Windows.Forms.Label
+    Friend WithEvents lblDiffentnofrm As System.Windows.Forms.Label
+
     Friend WithEvents cmbTrans As WebControl.WebCombo
     Friend WithEvents TxtTranName1 As WebControl.WebTextBox
     Friend WithEvents TxtTranName2 As WebControl.WebTextBox

@@ -9,8 +9,9 @@ Partial Class Frm_Transdetails
     End Class
     Friend Sub ClearFields()
     End Sub
-    ''' <summary>The holders (the company's ledger folios: the folio's id, its applicant's id) in the transferor list
-    ''' cmbAppNo, and the applicants (id twice) in the transferee list cmbtransfreename, as the save reads them.</summary>
+    ''' <summary>The holders (the company's ledger folios by their holder's name: the folio's id, its applicant's id) in
+    ''' the transferor list cmbAppNo, and the applicants (id twice) in the transferee list cmbtransfreename, as the save
+    ''' reads them; both show the names getappid gives, so a reopened transfer picks its entries.</summary>
     Friend Sub cmb_load_checkpdetails()
         Dim q As New Dictionary(Of String, String) From {{"f", "SELECT f.Id, f.FolioNo, f.ApplicantMasterId, p.FirstApplicantName FROM ShareLedgerFolio f LEFT JOIN ApplicantMaster p ON p.Id = f.ApplicantMasterId WHERE f.Delflag = 0"}, {"a", "SELECT Id, FirstApplicantName FROM ApplicantMaster WHERE IFNULL(DelFlag, 0) = 0"}}
         Dim ds As DataSet = New W23ACDALC.BaseDALC(lngcmpcd).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
@@ -19,7 +20,7 @@ Partial Class Frm_Transdetails
         Next
         If ds Is Nothing OrElse ds.Tables("f") Is Nothing OrElse ds.Tables("a") Is Nothing Then Exit Sub
         For Each r As DataRow In ds.Tables("f").Rows
-            cmbAppNo.Items.Add(CStr(NullToValue(r("FolioNo"), "")) & " - " & CStr(NullToValue(r("FirstApplicantName"), "")))
+            cmbAppNo.Items.Add(CStr(NullToValue(r("FirstApplicantName"), "")))
             cmbAppNo.ItemData.Add(r("Id"))
             cmbAppNo.ItemData1.Add(NullToValue(r("ApplicantMasterId"), 0))
         Next
@@ -33,42 +34,44 @@ Partial Class Frm_Transdetails
         Public Const NULLVAL As Double = 0
     End Class
     Friend NotInheritable Class ConstSET
-        Public Const Allotid As String = "Allotid"
-        Public Const Appid As String = "Appid"
-        Public Const CertNo As String = "CertNo"
-        Public Const CetyNo As String = "CetyNo"
-        Public Const ChangedDate As String = "ChangedDate"
-        Public Const Datetransfrm As String = "Datetransfrm"
-        Public Const DisNoclTo As String = "DisNoclTo"
-        Public Const DistNoFrm As String = "DistNoFrm"
-        Public Const Distinclfrm As String = "Distinclfrm"
-        Public Const DistnoTo As String = "DistnoTo"
-        Public Const DtofTransfrm As String = "DtofTransfrm"
-        Public Const IncId As String = ""
-        Public Const MemberType As String = "MemberType"
+        ' The columns of the saved transfer (TransofShare) that FillGridDetails reads back into the controls
+        ' the save writes them from, and the filter that picks the transfer worked on.
+        Public Const Allotid As String = "TranscateId"
+        Public Const Appid As String = "ApplicationMasterId"
+        Public Const CertNo As String = "TansfreecerticateNo"
+        Public Const CetyNo As String = "TansfreeNoshParchage"
+        Public Const ChangedDate As String = "Tansfreedatechange"
+        Public Const Datetransfrm As String = "TansfreeDate"
+        Public Const DisNoclTo As String = "FlagN2"
+        Public Const DistNoFrm As String = "disnoTransTo"
+        Public Const Distinclfrm As String = "FlagN1"
+        Public Const DistnoTo As String = "disnoTransfrm"
+        Public Const DtofTransfrm As String = "dateofTans"
+        Public Const IncId As String = "Id = "
+        Public Const MemberType As String = "Memtype"
         Public Const ModeCode1 As String = ""
         Public Const ModeCode2 As String = ""
         Public Const ModeCode3 As String = ""
         Public Const ModeName1 As String = ""
         Public Const ModeName2 As String = ""
         Public Const ModeName3 As String = ""
-        Public Const Modeoftransfr As String = "Modeoftransfr"
-        Public Const Noofsharehled As String = "Noofsharehled"
-        Public Const Noofshre As String = "Noofshre"
-        Public Const Nooftrasnshareheld As String = "Nooftrasnshareheld"
+        Public Const Modeoftransfr As String = "TansfreeMode"
+        Public Const Noofsharehled As String = "TransShareheld"
+        Public Const Noofshre As String = "TansfreeNoshreprchage"
+        Public Const Nooftrasnshareheld As String = "TrasNoshre"
         Public Const NullDefault As String = "0"
         Public Const NullDefault1 As String = "0"
         Public Const NullDefault2 As String = "0"
-        Public Const TblAllot As String = "TblAllot"
-        Public Const TramsofrCate As String = "TramsofrCate"
-        Public Const TransMode As String = "TransMode"
-        Public Const TransType As String = "TransType"
-        Public Const TransfrMem As String = "TransfrMem"
-        Public Const Valueheld As String = "Valueheld"
+        Public Const TblAllot As String = "TransofShare"
+        Public Const TramsofrCate As String = "TansfreeCate"
+        Public Const TransMode As String = "modeTrans"
+        Public Const TransType As String = "TansfreeModeshreHeld"
+        Public Const TransfrMem As String = "TansfreeMemName"
+        Public Const Valueheld As String = "Transofshrheld"
         Public Const datestring As String = "yyyy-MM-dd"
-        Public Const reasonF As String = "reasonF"
-        Public Const reasonT As String = "reasonT"
-        Public Const suresave As String = ""
+        Public Const reasonF As String = "FlagC2"
+        Public Const reasonT As String = "FlagC1"
+        Public Const suresave As String = Brasatia.Web.Const23Ac.SUCCESS_SAVE
     End Class
     Friend Sub display_trans(ByVal arg1 As Object)
     End Sub
@@ -80,7 +83,11 @@ Partial Class Frm_Transdetails
     Friend Function getAllotid(ByVal arg1 As Object) As String
         Return ""
     End Function
+    ''' <summary>The name of the applicant whose id is given, as the holder and transferee lists show it.</summary>
     Friend Function getappid(ByVal arg1 As Object) As String
+        For i As Integer = 0 To cmbtransfreename.ItemData.Count - 1
+            If CLng(cmbtransfreename.ItemData(i)) = CLng(arg1) Then Return CStr(cmbtransfreename.Items(i))
+        Next
         Return ""
     End Function
     Friend Function GetShareLedgerFolio(ByVal arg1 As Object) As Object
@@ -91,7 +98,12 @@ Partial Class Frm_Transdetails
     Friend Sub im_upd_second()
     End Sub
     Friend NotInheritable Class LangMsg
-        Public Const CompanyName As String = ""
+        ' The caption of the save message: the program's name, as on the other screens' messages.
+        Public Shared ReadOnly Property CompanyName As String
+            Get
+                Return Common.MBC_Headder
+            End Get
+        End Property
         ' The save passes it where the company id goes: the company worked on.
         Public Shared ReadOnly Property LoginUser As Integer
             Get
@@ -146,9 +158,12 @@ Partial Class Frm_Transdetails
         If text Is Nothing OrElse IsDBNull(text) Then Return ""
         Return CStr(text).Replace("'", "''")
     End Function
-    ''' <summary>The load worker Load starts fills the lists (Loaddata) on the form's thread.</summary>
+    ''' <summary>The load worker Load starts fills the lists (Loaddata) on the form's thread, then the screen
+    ''' from the transfer Sendoption loaded (FillGridDetails).</summary>
     Private Sub BgvWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BgvWorker.DoWork
         Me.Invoke(New MethodInvoker(AddressOf Loaddata))
+        Me.Invoke(New MethodInvoker(AddressOf FillGridDetails))
+
     End Sub
     Private Delegate Sub crpt_str(ByVal sender As Object, ByVal e As System.EventArgs)
 End Class

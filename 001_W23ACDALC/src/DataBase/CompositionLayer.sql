@@ -4869,7 +4869,7 @@ CREATE TABLE [TransofShare] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [TranscateId] DOUBLE DEFAULT 0,
   [MemberId] DOUBLE DEFAULT 0,
-  [dateofTans] DATETIME,
+  [dateofTans] DOUBLE DEFAULT 0,
   [modeTrans] TEXT COLLATE NOCASE,
   [disnoTransfrm] DOUBLE DEFAULT 0,
   [disnoTransTo] DOUBLE DEFAULT 0,
@@ -4877,7 +4877,7 @@ CREATE TABLE [TransofShare] (
   [Transofshrheld] DOUBLE DEFAULT 0,
   [TranscrfiNo] DOUBLE DEFAULT 0,
   [TrasNoshre] DOUBLE DEFAULT 0,
-  [Transdatechange] DATETIME,
+  [Transdatechange] DOUBLE DEFAULT 0,
   [chngModeHeld] TEXT COLLATE NOCASE,
   [TrnsbalanceHeld] DOUBLE DEFAULT 0,
   [Memtype] TEXT COLLATE NOCASE,
@@ -4885,11 +4885,11 @@ CREATE TABLE [TransofShare] (
   [TansfreeMemName] DOUBLE DEFAULT 0,
   [TansfreeMode] TEXT COLLATE NOCASE,
   [TansfreeshrHeld] DOUBLE DEFAULT 0,
-  [TansfreeDate] DATETIME,
+  [TansfreeDate] DOUBLE DEFAULT 0,
   [TansfreeNoshreprchage] DOUBLE DEFAULT 0,
   [TansfreecerticateNo] DOUBLE DEFAULT 0,
   [TansfreeNoshParchage] DOUBLE DEFAULT 0,
-  [Tansfreedatechange] DATETIME,
+  [Tansfreedatechange] DOUBLE DEFAULT 0,
   [TansfreeModeshreHeld] DOUBLE DEFAULT 0,
   [TansfreebalcesherHeld] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
@@ -5286,3 +5286,13 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
+-- Registers
+-- TransofShare keeps its dates as the numbers its entity holds (yyyyMMdd, yyyyMMddHHmmss), so its four date columns
+-- above are DOUBLE and a saved transfer reads back.
+-- A transfer saved again (updated from the transfer list) updates its row in the list's tblApplicantTransaction.
+CREATE TRIGGER [TransofShare_tblApplicantTransaction_upd] AFTER UPDATE ON [TransofShare] BEGIN
+  UPDATE [tblApplicantTransaction] SET [ApplicantMasterId] = NEW.[ApplicationMasterId], [Applicantname] = (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]),
+    [Member] = NEW.[MemberId], [TranscateId] = IFNULL(NULLIF(NEW.[TranscateId], 0), (SELECT [AuthcapialMasterId] FROM [ShareLedgerFolio] WHERE [Id] = NEW.[MemberId])),
+    [ApplicationMasterIdTo] = NEW.[ApplicationMasterIdTo], [disnoTransfrm] = NEW.[disnoTransfrm], [disnoTransTo] = NEW.[disnoTransTo]
+  WHERE [code] = NEW.[Id];
+END;
