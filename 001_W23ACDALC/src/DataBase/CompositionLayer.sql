@@ -4869,7 +4869,7 @@ CREATE TABLE [TransofShare] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [TranscateId] DOUBLE DEFAULT 0,
   [MemberId] DOUBLE DEFAULT 0,
-  [dateofTans] DATETIME,
+  [dateofTans] DOUBLE DEFAULT 0,
   [modeTrans] TEXT COLLATE NOCASE,
   [disnoTransfrm] DOUBLE DEFAULT 0,
   [disnoTransTo] DOUBLE DEFAULT 0,
@@ -4877,7 +4877,7 @@ CREATE TABLE [TransofShare] (
   [Transofshrheld] DOUBLE DEFAULT 0,
   [TranscrfiNo] DOUBLE DEFAULT 0,
   [TrasNoshre] DOUBLE DEFAULT 0,
-  [Transdatechange] DATETIME,
+  [Transdatechange] DOUBLE DEFAULT 0,
   [chngModeHeld] TEXT COLLATE NOCASE,
   [TrnsbalanceHeld] DOUBLE DEFAULT 0,
   [Memtype] TEXT COLLATE NOCASE,
@@ -4885,11 +4885,11 @@ CREATE TABLE [TransofShare] (
   [TansfreeMemName] DOUBLE DEFAULT 0,
   [TansfreeMode] TEXT COLLATE NOCASE,
   [TansfreeshrHeld] DOUBLE DEFAULT 0,
-  [TansfreeDate] DATETIME,
+  [TansfreeDate] DOUBLE DEFAULT 0,
   [TansfreeNoshreprchage] DOUBLE DEFAULT 0,
   [TansfreecerticateNo] DOUBLE DEFAULT 0,
   [TansfreeNoshParchage] DOUBLE DEFAULT 0,
-  [Tansfreedatechange] DATETIME,
+  [Tansfreedatechange] DOUBLE DEFAULT 0,
   [TansfreeModeshreHeld] DOUBLE DEFAULT 0,
   [TansfreebalcesherHeld] DOUBLE DEFAULT 0,
   [FlagC1] TEXT COLLATE NOCASE,
@@ -5408,3 +5408,13 @@ INSERT INTO [MasterDetailIFSC_INC_22] ([ElementName], [Children], [DataType], [S
   SELECT [ElementName], [Children], [DataType], [SchemeName], [MasterNamespace], [WidthPattern] FROM [MasterDetail_INC_22] ORDER BY [id];
 -- The answers saved on the Form 18 screen as that writer reads them: the form's id, the label's name, the value.
 CREATE VIEW [FORM22_INC] AS SELECT [ID], CAST([FlagN1] AS INTEGER) AS [FlagN1], [ElementName] AS [FIELDCODE_242185], [DataInput] AS [VALUE_38009] FROM [Form18];
+-- Registers
+-- TransofShare keeps its dates as the numbers its entity holds (yyyyMMdd, yyyyMMddHHmmss), so its four date columns
+-- above are DOUBLE and a saved transfer reads back.
+-- A transfer saved again (updated from the transfer list) updates its row in the list's tblApplicantTransaction.
+CREATE TRIGGER [TransofShare_tblApplicantTransaction_upd] AFTER UPDATE ON [TransofShare] BEGIN
+  UPDATE [tblApplicantTransaction] SET [ApplicantMasterId] = NEW.[ApplicationMasterId], [Applicantname] = (SELECT [FirstApplicantName] FROM [ApplicantMaster] WHERE [Id] = NEW.[ApplicationMasterId]),
+    [Member] = NEW.[MemberId], [TranscateId] = IFNULL(NULLIF(NEW.[TranscateId], 0), (SELECT [AuthcapialMasterId] FROM [ShareLedgerFolio] WHERE [Id] = NEW.[MemberId])),
+    [ApplicationMasterIdTo] = NEW.[ApplicationMasterIdTo], [disnoTransfrm] = NEW.[disnoTransfrm], [disnoTransTo] = NEW.[disnoTransTo]
+  WHERE [code] = NEW.[Id];
+END;
