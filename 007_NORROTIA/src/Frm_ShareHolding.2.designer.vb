@@ -2151,141 +2151,142 @@ Partial Class Frm_ShareHolding
         Me.Controls.Add(Me.txtNoofsharesheldbypromoters_CY)
         Me.txtPromoterHolding02_CY_twe = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtPromoterHolding02_CY_twe)
-        Me.GupTitleMarkedDolTxt = New WebControl.WebTextBox()
+        ' The row and column labels of the shareholding pattern: their Tags make the keys (TagId) its boxes are saved under (gup).
+        Me.GupTitleMarkedDolTxt = New WebControl.WebTextBox() With {.Tag = "TitleMarkedDolTxt"}
         Me.Controls.Add(Me.GupTitleMarkedDolTxt)
-        Me.GupTotalSharesOther1Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesOther1Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesOther1Txt"}
         Me.Controls.Add(Me.GupTotalSharesOther1Txt)
-        Me.GupTitleBackDolMarTxt = New WebControl.WebTextBox()
+        Me.GupTitleBackDolMarTxt = New WebControl.WebTextBox() With {.Tag = "TitleBackDolMarTxt"}
         Me.Controls.Add(Me.GupTitleBackDolMarTxt)
-        Me.GupTitleTotalClsDate3Txt = New WebControl.WebTextBox()
+        Me.GupTitleTotalClsDate3Txt = New WebControl.WebTextBox() With {.Tag = "TitleTotalClsDate3Txt"}
         Me.Controls.Add(Me.GupTitleTotalClsDate3Txt)
-        Me.GupTitleTotalClsDate1Txt = New WebControl.WebTextBox()
+        Me.GupTitleTotalClsDate1Txt = New WebControl.WebTextBox() With {.Tag = "TitleTotalClsDate1Txt"}
         Me.Controls.Add(Me.GupTitleTotalClsDate1Txt)
-        Me.GupTitleTotalClsDate2Txt = New WebControl.WebTextBox()
+        Me.GupTitleTotalClsDate2Txt = New WebControl.WebTextBox() With {.Tag = "TitleTotalClsDate2Txt"}
         Me.Controls.Add(Me.GupTitleTotalClsDate2Txt)
-        Me.GupTitleSharesListedHC1Txt = New WebControl.WebTextBox()
+        Me.GupTitleSharesListedHC1Txt = New WebControl.WebTextBox() With {.Tag = "TitleSharesListedHC1Txt"}
         Me.Controls.Add(Me.GupTitleSharesListedHC1Txt)
-        Me.GupTitleAbsDolDateCount1Txt = New WebControl.WebTextBox()
+        Me.GupTitleAbsDolDateCount1Txt = New WebControl.WebTextBox() With {.Tag = "TitleAbsDolDateCount1Txt"}
         Me.Controls.Add(Me.GupTitleAbsDolDateCount1Txt)
-        Me.GupTitle2a = New WebControl.WebTextBox()
+        Me.GupTitle2a = New WebControl.WebTextBox() With {.Tag = "Title2a"}
         Me.Controls.Add(Me.GupTitle2a)
-        Me.GupTitleNoOfHoldingsDollTxt = New WebControl.WebTextBox()
+        Me.GupTitleNoOfHoldingsDollTxt = New WebControl.WebTextBox() With {.Tag = "TitleNoOfHoldingsDollTxt"}
         Me.Controls.Add(Me.GupTitleNoOfHoldingsDollTxt)
-        Me.GupTotalSharesOther2Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesOther2Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesOther2Txt"}
         Me.Controls.Add(Me.GupTotalSharesOther2Txt)
-        Me.GupTitle4 = New WebControl.WebTextBox()
+        Me.GupTitle4 = New WebControl.WebTextBox() With {.Tag = "Title4"}
         Me.Controls.Add(Me.GupTitle4)
-        Me.GupTitle1 = New WebControl.WebTextBox()
+        Me.GupTitle1 = New WebControl.WebTextBox() With {.Tag = "Title1"}
         Me.Controls.Add(Me.GupTitle1)
-        Me.GupTitleDivTxt = New WebControl.WebTextBox()
+        Me.GupTitleDivTxt = New WebControl.WebTextBox() With {.Tag = "TitleDivTxt"}
         Me.Controls.Add(Me.GupTitleDivTxt)
-        Me.GupTitleDolTxt = New WebControl.WebTextBox()
+        Me.GupTitleDolTxt = New WebControl.WebTextBox() With {.Tag = "TitleDolTxt"}
         Me.Controls.Add(Me.GupTitleDolTxt)
-        Me.GupTitleBackDolTxt = New WebControl.WebTextBox()
+        Me.GupTitleBackDolTxt = New WebControl.WebTextBox() With {.Tag = "TitleBackDolTxt"}
         Me.Controls.Add(Me.GupTitleBackDolTxt)
-        Me.GupTitlePercTxt = New WebControl.WebTextBox()
+        Me.GupTitlePercTxt = New WebControl.WebTextBox() With {.Tag = "TitlePercTxt"}
         Me.Controls.Add(Me.GupTitlePercTxt)
-        Me.GupTitleAbsDolDateCount2Txt = New WebControl.WebTextBox()
+        Me.GupTitleAbsDolDateCount2Txt = New WebControl.WebTextBox() With {.Tag = "TitleAbsDolDateCount2Txt"}
         Me.Controls.Add(Me.GupTitleAbsDolDateCount2Txt)
-        Me.GupTitleB01Txt = New WebControl.WebTextBox()
+        Me.GupTitleB01Txt = New WebControl.WebTextBox() With {.Tag = "TitleB01Txt"}
         Me.Controls.Add(Me.GupTitleB01Txt)
-        Me.GupHeader1Txt = New WebControl.WebTextBox()
+        Me.GupHeader1Txt = New WebControl.WebTextBox() With {.Tag = "Header1Txt"}
         Me.Controls.Add(Me.GupHeader1Txt)
-        Me.GupHeader2Txt = New WebControl.WebTextBox()
+        Me.GupHeader2Txt = New WebControl.WebTextBox() With {.Tag = "Header2Txt"}
         Me.Controls.Add(Me.GupHeader2Txt)
-        Me.GupHeader3Txt = New WebControl.WebTextBox()
+        Me.GupHeader3Txt = New WebControl.WebTextBox() With {.Tag = "Header3Txt"}
         Me.Controls.Add(Me.GupHeader3Txt)
-        Me.GupTotalSharesB1Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesB1Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesB1Txt"}
         Me.Controls.Add(Me.GupTotalSharesB1Txt)
-        Me.GupTitleB02Txt = New WebControl.WebTextBox()
+        Me.GupTitleB02Txt = New WebControl.WebTextBox() With {.Tag = "TitleB02Txt"}
         Me.Controls.Add(Me.GupTitleB02Txt)
-        Me.GupTitleB03Txt = New WebControl.WebTextBox()
+        Me.GupTitleB03Txt = New WebControl.WebTextBox() With {.Tag = "TitleB03Txt"}
         Me.Controls.Add(Me.GupTitleB03Txt)
-        Me.GupTitleB04Txt = New WebControl.WebTextBox()
+        Me.GupTitleB04Txt = New WebControl.WebTextBox() With {.Tag = "TitleB04Txt"}
         Me.Controls.Add(Me.GupTitleB04Txt)
-        Me.GupTitleB05Txt = New WebControl.WebTextBox()
+        Me.GupTitleB05Txt = New WebControl.WebTextBox() With {.Tag = "TitleB05Txt"}
         Me.Controls.Add(Me.GupTitleB05Txt)
-        Me.GupTitleB06Txt = New WebControl.WebTextBox()
+        Me.GupTitleB06Txt = New WebControl.WebTextBox() With {.Tag = "TitleB06Txt"}
         Me.Controls.Add(Me.GupTitleB06Txt)
-        Me.GupTitleB07Txt = New WebControl.WebTextBox()
+        Me.GupTitleB07Txt = New WebControl.WebTextBox() With {.Tag = "TitleB07Txt"}
         Me.Controls.Add(Me.GupTitleB07Txt)
-        Me.GupTitleB08Txt = New WebControl.WebTextBox()
+        Me.GupTitleB08Txt = New WebControl.WebTextBox() With {.Tag = "TitleB08Txt"}
         Me.Controls.Add(Me.GupTitleB08Txt)
-        Me.GupTitleB09Txt = New WebControl.WebTextBox()
+        Me.GupTitleB09Txt = New WebControl.WebTextBox() With {.Tag = "TitleB09Txt"}
         Me.Controls.Add(Me.GupTitleB09Txt)
-        Me.GupTitleB10Txt = New WebControl.WebTextBox()
+        Me.GupTitleB10Txt = New WebControl.WebTextBox() With {.Tag = "TitleB10Txt"}
         Me.Controls.Add(Me.GupTitleB10Txt)
-        Me.GupTitleB11Txt = New WebControl.WebTextBox()
+        Me.GupTitleB11Txt = New WebControl.WebTextBox() With {.Tag = "TitleB11Txt"}
         Me.Controls.Add(Me.GupTitleB11Txt)
-        Me.GupTitleB12Txt = New WebControl.WebTextBox()
+        Me.GupTitleB12Txt = New WebControl.WebTextBox() With {.Tag = "TitleB12Txt"}
         Me.Controls.Add(Me.GupTitleB12Txt)
-        Me.GupTitleB13Txt = New WebControl.WebTextBox()
+        Me.GupTitleB13Txt = New WebControl.WebTextBox() With {.Tag = "TitleB13Txt"}
         Me.Controls.Add(Me.GupTitleB13Txt)
-        Me.GupTitleB14Txt = New WebControl.WebTextBox()
+        Me.GupTitleB14Txt = New WebControl.WebTextBox() With {.Tag = "TitleB14Txt"}
         Me.Controls.Add(Me.GupTitleB14Txt)
-        Me.GupTitleB15Txt = New WebControl.WebTextBox()
+        Me.GupTitleB15Txt = New WebControl.WebTextBox() With {.Tag = "TitleB15Txt"}
         Me.Controls.Add(Me.GupTitleB15Txt)
-        Me.GupTotalSharesB2Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesB2Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesB2Txt"}
         Me.Controls.Add(Me.GupTotalSharesB2Txt)
-        Me.GupFromTxt = New WebControl.WebTextBox()
+        Me.GupFromTxt = New WebControl.WebTextBox() With {.Tag = "FromTxt"}
         Me.Controls.Add(Me.GupFromTxt)
-        Me.GupTotalSharesB3Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesB3Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesB3Txt"}
         Me.Controls.Add(Me.GupTotalSharesB3Txt)
-        Me.GupToTxt = New WebControl.WebTextBox()
+        Me.GupToTxt = New WebControl.WebTextBox() With {.Tag = "ToTxt"}
         Me.Controls.Add(Me.GupToTxt)
-        Me.GupTitleB16Txt = New WebControl.WebTextBox()
+        Me.GupTitleB16Txt = New WebControl.WebTextBox() With {.Tag = "TitleB16Txt"}
         Me.Controls.Add(Me.GupTitleB16Txt)
-        Me.GupTotalSharesB4Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesB4Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesB4Txt"}
         Me.Controls.Add(Me.GupTotalSharesB4Txt)
-        Me.GupTitleC1Txt = New WebControl.WebTextBox()
+        Me.GupTitleC1Txt = New WebControl.WebTextBox() With {.Tag = "TitleC1Txt"}
         Me.Controls.Add(Me.GupTitleC1Txt)
-        Me.GupTotalSharesC1Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesC1Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesC1Txt"}
         Me.Controls.Add(Me.GupTotalSharesC1Txt)
-        Me.GupTitleC2Txt = New WebControl.WebTextBox()
+        Me.GupTitleC2Txt = New WebControl.WebTextBox() With {.Tag = "TitleC2Txt"}
         Me.Controls.Add(Me.GupTitleC2Txt)
-        Me.GupTitleC3Txt = New WebControl.WebTextBox()
+        Me.GupTitleC3Txt = New WebControl.WebTextBox() With {.Tag = "TitleC3Txt"}
         Me.Controls.Add(Me.GupTitleC3Txt)
-        Me.GupTotalSharesC2Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesC2Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesC2Txt"}
         Me.Controls.Add(Me.GupTotalSharesC2Txt)
-        Me.GupTotalSharesC3Txt = New WebControl.WebTextBox()
+        Me.GupTotalSharesC3Txt = New WebControl.WebTextBox() With {.Tag = "TotalSharesC3Txt"}
         Me.Controls.Add(Me.GupTotalSharesC3Txt)
-        Me.GupTitleD1Txt = New WebControl.WebTextBox()
+        Me.GupTitleD1Txt = New WebControl.WebTextBox() With {.Tag = "TitleD1Txt"}
         Me.Controls.Add(Me.GupTitleD1Txt)
-        Me.GupColumnD01Txt = New WebControl.WebTextBox()
+        Me.GupColumnD01Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD01Txt"}
         Me.Controls.Add(Me.GupColumnD01Txt)
-        Me.GupColumnD02Txt = New WebControl.WebTextBox()
+        Me.GupColumnD02Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD02Txt"}
         Me.Controls.Add(Me.GupColumnD02Txt)
-        Me.GupColumnD03Txt = New WebControl.WebTextBox()
+        Me.GupColumnD03Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD03Txt"}
         Me.Controls.Add(Me.GupColumnD03Txt)
-        Me.GupColumnD04Txt = New WebControl.WebTextBox()
+        Me.GupColumnD04Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD04Txt"}
         Me.Controls.Add(Me.GupColumnD04Txt)
-        Me.GupColumnD05Txt = New WebControl.WebTextBox()
+        Me.GupColumnD05Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD05Txt"}
         Me.Controls.Add(Me.GupColumnD05Txt)
-        Me.GupColumnD06Txt = New WebControl.WebTextBox()
+        Me.GupColumnD06Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD06Txt"}
         Me.Controls.Add(Me.GupColumnD06Txt)
-        Me.GupColumnD07Txt = New WebControl.WebTextBox()
+        Me.GupColumnD07Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD07Txt"}
         Me.Controls.Add(Me.GupColumnD07Txt)
-        Me.GupTotalListedHkTxt = New WebControl.WebTextBox()
+        Me.GupTotalListedHkTxt = New WebControl.WebTextBox() With {.Tag = "TotalListedHkTxt"}
         Me.Controls.Add(Me.GupTotalListedHkTxt)
-        Me.GupColumnD08Txt = New WebControl.WebTextBox()
+        Me.GupColumnD08Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD08Txt"}
         Me.Controls.Add(Me.GupColumnD08Txt)
-        Me.GupColumnD09Txt = New WebControl.WebTextBox()
+        Me.GupColumnD09Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD09Txt"}
         Me.Controls.Add(Me.GupColumnD09Txt)
-        Me.GupColumnD10Txt = New WebControl.WebTextBox()
+        Me.GupColumnD10Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD10Txt"}
         Me.Controls.Add(Me.GupColumnD10Txt)
-        Me.GupColumnD11Txt = New WebControl.WebTextBox()
+        Me.GupColumnD11Txt = New WebControl.WebTextBox() With {.Tag = "ColumnD11Txt"}
         Me.Controls.Add(Me.GupColumnD11Txt)
-        Me.GupTitleD2Txt = New WebControl.WebTextBox()
+        Me.GupTitleD2Txt = New WebControl.WebTextBox() With {.Tag = "TitleD2Txt"}
         Me.Controls.Add(Me.GupTitleD2Txt)
-        Me.GupTitleD3Txt = New WebControl.WebTextBox()
+        Me.GupTitleD3Txt = New WebControl.WebTextBox() With {.Tag = "TitleD3Txt"}
         Me.Controls.Add(Me.GupTitleD3Txt)
-        Me.GupTitleD4Txt = New WebControl.WebTextBox()
+        Me.GupTitleD4Txt = New WebControl.WebTextBox() With {.Tag = "TitleD4Txt"}
         Me.Controls.Add(Me.GupTitleD4Txt)
-        Me.GupTitleD5Txt = New WebControl.WebTextBox()
+        Me.GupTitleD5Txt = New WebControl.WebTextBox() With {.Tag = "TitleD5Txt"}
         Me.Controls.Add(Me.GupTitleD5Txt)
-        Me.GupTitleD6Txt = New WebControl.WebTextBox()
+        Me.GupTitleD6Txt = New WebControl.WebTextBox() With {.Tag = "TitleD6Txt"}
         Me.Controls.Add(Me.GupTitleD6Txt)
-        Me.GupTotalSharesHkTxt = New WebControl.WebTextBox()
+        Me.GupTotalSharesHkTxt = New WebControl.WebTextBox() With {.Tag = "TotalSharesHkTxt"}
         Me.Controls.Add(Me.GupTotalSharesHkTxt)
         Me.lbl_ShareRow09 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_ShareRow09)

@@ -153,6 +153,8 @@ Partial Public Class Frm_ShareHolding
         If c.Insert(MyException, DatabaseDefault) Then
             MyWait.Close()
             Application.DoEvents()
+            ' The year's saved rows are read back, so the boxes and the grid carry their ids and a new save updates them.
+            Call BGShowForm_DoWork()
             ' The totals are recalculated only after a successful insert, and the three Cal_
             ' routines run in this fixed order.
             Call Cal_Tot_NoOfShare_Sub()

@@ -14,10 +14,14 @@ Partial Class Frm_ShareHolding
     Friend WithEvents AbsDolDateCount3wTxt As New TextBox
     Friend WithEvents AbsDolDateCount4wTxt As New TextBox
     Friend WithEvents AbsDolDateHeaderTxt As New TextBox
-    ' Before the investor rows are queued: the year worked on is the rows' year, and the rows run from 7
-    ' down to the last one holding an investor's name.
+    ' Before the investor rows are queued: the year worked on is the rows' year, the pattern's boxes are
+    ' queued under the keys gup reads them back by, and the rows run from 7 down to the last one holding
+    ' an investor's name.
     Private Sub Add_Data_Default()
         Fyear = year
+        m_QueueKeys = True
+        gup()
+        m_QueueKeys = False
         Lastrow = 6
         Dim used = WebSpreadsheet1.ActiveSheet.UsedRange
         For r As Integer = 7 To used.Row + used.Rows.Count - 1
@@ -38,7 +42,9 @@ Partial Class Frm_ShareHolding
     Friend WithEvents BackDowlTxt As New TextBox
     Private Sub Cal_Tot_NoOfShareS()
     End Sub
+    ' The total of the share-count boxes (Tot_NoOfShare_Sub), as their TextChanged handlers make it.
     Private Sub Cal_Tot_NoOfShare_Sub()
+        NoOfShare_Sub1_TextChanged(Nothing, EventArgs.Empty)
     End Sub
     Private Sub Cal_Tot_Persent_Sub()
     End Sub
@@ -175,7 +181,13 @@ Partial Class Frm_ShareHolding
         Next
         Lastrow = r - 1
     End Sub
+    ' The year's figures (the data layer returns them as FormMGT7, the lookup reads dataformmgt7) go back
+    ' into the pattern's boxes by their keys (gup), each box keeping its row's id so a new save updates it.
     Private Sub SetWeb()
+        dt = data_share
+        If dt Is Nothing OrElse dt.Tables("FormMGT7") Is Nothing Then Return
+        dt.Tables("FormMGT7").TableName = "dataformmgt7"
+        gup()
     End Sub
     Friend WithEvents ShareB1Row01Txt As New TextBox
     Friend WithEvents ShareB1Row02Txt As New TextBox
@@ -377,10 +389,21 @@ Partial Class Frm_ShareHolding
     Private Sub guj(ByVal TagId As String, ByVal txt As TextBox)
         FillData(TagId, txt)
     End Sub
-    ''' <summary>Places the stored value and record id of a key in its box (the FillDataDefault lookup).</summary>
+    ''' <summary>
+    ''' Places the stored value and record id of a key in its box (the FillDataDefault lookup); while the
+    ''' screen is saved (Add_Data_Default) it queues the box under its key instead. BackDolTxt, whose change
+    ''' runs gup, is one of the boxes filled: a fill under way does not start another.
+    ''' </summary>
     Private Sub guk(ByVal TagId As String, ByVal txt As TextBox)
-        FillDataDefault(TagId, txt)
+        If m_QueueKeys Then
+            Add_FillData(TagId, txt)
+        ElseIf Not m_Filling Then
+            m_Filling = True
+            FillDataDefault(TagId, txt)
+            m_Filling = False
+        End If
     End Sub
+    Private m_QueueKeys, m_Filling As Boolean
     ' The TextChanged handlers are also run directly, with no sender.
     Private Sub guw()
         guw(Nothing, EventArgs.Empty)
