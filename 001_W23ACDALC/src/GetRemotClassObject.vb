@@ -4524,6 +4524,9 @@ Public Class GetRemotClassObject
         FormMBP1_DALC_GetMasterdata = New DataSet
         objdir = New FormMBP1_DALC(CompId)
         ds = objdir.GetDataDirector
+        ' Form 3B reads its two figures for the company and year from the same master data.
+        Dim figures3B As DataSet = objdir.GetComp_TEMP(CompId, FYear)
+        If figures3B.Tables.Count > 0 Then FormMBP1_DALC_GetMasterdata.Tables.Add(figures3B.Tables(0).Copy)
         objdir.Dispose()
         If (Not ds Is Nothing) Then
             If (Not ds.Tables(tblDIR_Directormas) Is Nothing) Then

@@ -103,8 +103,19 @@ Partial Class MdiMain
             Return gFinTo
         End Get
     End Property
-    Friend Sub Gform3B(ByVal arg1 As Object, ByVal arg2 As Object, ByVal arg3 As Object, ByVal arg4 As Object)
+    ' Form 3B for the company worked on and the year chosen: its total employees and their remuneration (read
+    ' by frm3B_btn from Comp_TEMP), written as a document under Temp for the report viewer (PrintToCrystalReport).
+    Friend Sub Gform3B(ByVal employees As Object, ByVal remuneration As Object, ByVal arg3 As Object, ByVal arg4 As Object)
+        Dim folder As String = IO.Path.Combine(Application.StartupPath, "Temp")
+        IO.Directory.CreateDirectory(folder)
+        m_Form3BFile = IO.Path.Combine(folder, "Form3B_" & GetassType & "_" & GetBizsno & ".doc")
+        Dim doc As Word.Document = New Word.Application().Documents.Add()
+        doc.Content.Text = "Form 3B" & vbCr & CLSCompny.c_CoName & vbCr & "Financial year " & gFinFrom.ToString("dd-MMM-yyyy") & " to " & gFinTo.ToString("dd-MMM-yyyy") & vbCr &
+            "Total employees: " & CStr(employees) & vbCr & "Employees remuneration: " & CStr(remuneration)
+        doc.SaveAs(m_Form3BFile)
+        doc.Close()
     End Sub
+    Private m_Form3BFile As String
     ' The help file under the startup folder (shipped as HelpFile\Help.pdf).
     Friend gstrAppHelpFiles As Object = "\HelpFile\Help.pdf"
     Friend Const gstrAppSignActase As String = ""
@@ -147,7 +158,13 @@ Partial Class MdiMain
     End Sub
     ' A split button the code reads and the designer lacks: created with the form, not placed on it.
     Friend pmAuthorised As New System.Windows.Forms.ToolStripSplitButton
+    ' The report viewer: the Form 3B document Gform3B wrote, shown in a window of the main window.
     Friend Sub PrintToCrystalReport()
+        Dim viewer As New Form With {.Text = "Form 3B", .MdiParent = Me}
+        Dim report As New AxDSOFramer.AxFramerControl With {.Dock = DockStyle.Fill}
+        viewer.Controls.Add(report)
+        viewer.Show()
+        report.Open(m_Form3BFile)
     End Sub
     Friend ReadURL As Object
     Friend Const rstrAdddesigmaster As String = "Add the designations first (designation master)."

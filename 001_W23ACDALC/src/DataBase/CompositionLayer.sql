@@ -5286,3 +5286,13 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
+-- h36
+-- Form 3B's two figures for a company and year, under the names its launcher (frm3B_btn) reads from the
+-- MBP-1 master data: F2B_ZIP the total employees, F2B_JUR the employees' remuneration.
+CREATE TABLE [Comp_TEMP] (
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyId] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [F2B_ZIP] TEXT COLLATE NOCASE,
+  [F2B_JUR] TEXT COLLATE NOCASE
+);

@@ -33,5 +33,28 @@ Namespace EForms2
             Dim g = OpenShareholding()
             Assert.Equal("1300", Member(Of TextBox)(g, "ShareB1Row01Txt").Text)
         End Sub
+
+        <Fact>
+        Public Sub Form3BWarnsWithoutItsFiguresAndShowsTheFormWithThem()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            Dim item = Member(Of ToolStripMenuItem)(main, "__n421dd6c30feb9149b349ae67")
+            item.PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Total Employees and Empoyees Remuneration both are required"))
+            Assert.Empty(main.MdiChildren)
+
+            ' The figures saved for the company and year (another year's are not read).
+            Rows("INSERT INTO Comp_TEMP (CompanyId, Fyear, F2B_ZIP, F2B_JUR) VALUES (1, 2022, '9', '90000'), (1, 2023, '12', '480000')")
+            item.PerformClick()
+            Pump()
+            Dim viewer = main.MdiChildren.Single()
+            m_UnderTest.Add(viewer)
+            Dim text = CStr(Member(Of Object)(viewer.Controls(0), "ActiveDocument").Content.Text)
+            Assert.Contains("Total employees: 12", text)
+            Assert.Contains("Employees remuneration: 480000", text)
+            viewer.Dispose()
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Temp", "Form3B_1_2023.doc"))
+        End Sub
     End Class
 End Namespace
