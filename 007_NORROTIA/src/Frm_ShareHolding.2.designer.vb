@@ -3278,6 +3278,7 @@ Partial Class Frm_ShareHolding
         Me.Controls.Add(Me.TB_440)
         Me.TB_449 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TB_449)
+        PlaceSharePattern()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents txtOtherHolding03_twe As WebControl.WebTextBox

@@ -1,5 +1,6 @@
 ' Members that the pieces of Frm_ShareHolding use and no piece declares, written from their callers.
-' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+' Controls the code reads but the designer lacks are created with the form (As New); PlaceSharePattern
+' places the pattern's boxes (those gup fills and the save queues) with their row and column labels.
 Partial Class Frm_ShareHolding
     Friend WithEvents AbsDolDateCount1Txt As New TextBox
     Friend WithEvents AbsDolDateCount1uTxt As New TextBox
@@ -395,7 +396,9 @@ Partial Class Frm_ShareHolding
     ''' runs gup, is one of the boxes filled: a fill under way does not start another.
     ''' </summary>
     Private Sub guk(ByVal TagId As String, ByVal txt As TextBox)
-        If m_QueueKeys Then
+        If m_Cells IsNot Nothing Then
+            m_Cells.Add(New KeyValuePair(Of String, TextBox)(TagId, txt))
+        ElseIf m_QueueKeys Then
             Add_FillData(TagId, txt)
         ElseIf Not m_Filling Then
             m_Filling = True
@@ -404,6 +407,43 @@ Partial Class Frm_ShareHolding
         End If
     End Sub
     Private m_QueueKeys, m_Filling As Boolean
+    Private m_Cells As List(Of KeyValuePair(Of String, TextBox))
+    ' The pattern on a scrollable page, Save and Close in a bar above it: each box gup fills sits in the row of its
+    ' key's row label and the column of its column label (a key that is one label's Tag alone: the first
+    ' column); the labels show their Tags.
+    Private Sub PlaceSharePattern()
+        Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}, bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Controls.Add(bar) : Controls.Add(page) : bar.BringToFront() : page.BringToFront() : Size = New Size(1000, 640)
+        Btn_Save.Text = "Save" : Btn_Cancel.Text = "Close"
+        Btn_Save.SetBounds(10, 8, 90, 26) : Btn_Cancel.SetBounds(110, 8, 90, 26)
+        bar.Controls.Add(Btn_Save) : bar.Controls.Add(Btn_Cancel)
+        Dim labels As New List(Of Control), rows As New List(Of Control), cols As New List(Of Control)
+        For Each c As Control In Controls
+            If TypeOf c.Tag Is String Then labels.Add(c)
+        Next
+        m_Cells = New List(Of KeyValuePair(Of String, TextBox))
+        gup()
+        For Each cell As KeyValuePair(Of String, TextBox) In m_Cells
+            Dim row As Control = Nothing, col As Control = Nothing
+            For Each r As Control In labels
+                For Each k As Control In labels
+                    If cell.Key = CStr(r.Tag) & CStr(k.Tag) Then row = r : col = k
+                Next
+            Next
+            If row Is Nothing Then row = labels.Find(Function(l) CStr(l.Tag) = cell.Key)
+            If Not rows.Contains(row) Then rows.Add(row)
+            If col IsNot Nothing AndAlso Not cols.Contains(col) Then cols.Add(col)
+            cell.Value.SetBounds(265 + If(col Is Nothing, 0, cols.IndexOf(col) + 1) * 95, 60 + rows.IndexOf(row) * 26, 90, 22)
+            page.Controls.Add(cell.Value)
+        Next
+        m_Cells = Nothing
+        For Each l As Control In labels
+            l.Text = CStr(l.Tag) : DirectCast(l, TextBox).ReadOnly = True
+            If rows.Contains(l) Then l.SetBounds(10, 60 + rows.IndexOf(l) * 26, 250, 22)
+            If cols.Contains(l) Then DirectCast(l, TextBox).Multiline = True : l.SetBounds(265 + (cols.IndexOf(l) + 1) * 95, 10, 90, 44)
+            page.Controls.Add(l)
+        Next
+    End Sub
     ' The TextChanged handlers are also run directly, with no sender.
     Private Sub guw()
         guw(Nothing, EventArgs.Empty)

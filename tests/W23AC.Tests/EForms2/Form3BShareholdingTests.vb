@@ -16,6 +16,8 @@ Namespace EForms2
         <Fact>
         Public Sub ShareholdingPatternSavesForTheYearUpdatesOnANewSaveAndShowsAgain()
             Dim f = OpenShareholding()
+            ' The box sits on the screen (placed with the pattern), where a user types the figure.
+            Assert.Same(f, Member(Of TextBox)(f, "ShareB1Row01Txt").FindForm())
             Member(Of TextBox)(f, "ShareB1Row01Txt").Text = "1200"
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()
