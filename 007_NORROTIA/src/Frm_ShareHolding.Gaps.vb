@@ -437,6 +437,8 @@ Partial Class Frm_ShareHolding
             page.Controls.Add(cell.Value)
         Next
         m_Cells = Nothing
+        ' Below the pattern: the investors' sheet, whose rows from 7 the save reads too.
+        WebSpreadsheet1.SetBounds(10, 70 + rows.Count * 26, 960, 300) : page.Controls.Add(WebSpreadsheet1)
         For Each l As Control In labels
             l.Text = CStr(l.Tag) : DirectCast(l, TextBox).ReadOnly = True
             If rows.Contains(l) Then l.SetBounds(10, 60 + rows.IndexOf(l) * 26, 250, 22)
