@@ -1,5 +1,6 @@
 ' Members that the pieces of Frm_ShareHolding use and no piece declares, written from their callers.
-' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+' Controls the code reads but the designer lacks are created with the form (As New); PlaceSharePattern
+' places the pattern's boxes (those gup fills and the save queues) with their row and column labels.
 Partial Class Frm_ShareHolding
     Friend WithEvents AbsDolDateCount1Txt As New TextBox
     Friend WithEvents AbsDolDateCount1uTxt As New TextBox
@@ -14,10 +15,14 @@ Partial Class Frm_ShareHolding
     Friend WithEvents AbsDolDateCount3wTxt As New TextBox
     Friend WithEvents AbsDolDateCount4wTxt As New TextBox
     Friend WithEvents AbsDolDateHeaderTxt As New TextBox
-    ' Before the investor rows are queued: the year worked on is the rows' year, and the rows run from 7
-    ' down to the last one holding an investor's name.
+    ' Before the investor rows are queued: the year worked on is the rows' year, the pattern's boxes are
+    ' queued under the keys gup reads them back by, and the rows run from 7 down to the last one holding
+    ' an investor's name.
     Private Sub Add_Data_Default()
         Fyear = year
+        m_QueueKeys = True
+        gup()
+        m_QueueKeys = False
         Lastrow = 6
         Dim used = WebSpreadsheet1.ActiveSheet.UsedRange
         For r As Integer = 7 To used.Row + used.Rows.Count - 1
@@ -38,7 +43,9 @@ Partial Class Frm_ShareHolding
     Friend WithEvents BackDowlTxt As New TextBox
     Private Sub Cal_Tot_NoOfShareS()
     End Sub
+    ' The total of the share-count boxes (Tot_NoOfShare_Sub), as their TextChanged handlers make it.
     Private Sub Cal_Tot_NoOfShare_Sub()
+        NoOfShare_Sub1_TextChanged(Nothing, EventArgs.Empty)
     End Sub
     Private Sub Cal_Tot_Persent_Sub()
     End Sub
@@ -175,7 +182,13 @@ Partial Class Frm_ShareHolding
         Next
         Lastrow = r - 1
     End Sub
+    ' The year's figures (the data layer returns them as FormMGT7, the lookup reads dataformmgt7) go back
+    ' into the pattern's boxes by their keys (gup), each box keeping its row's id so a new save updates it.
     Private Sub SetWeb()
+        dt = data_share
+        If dt Is Nothing OrElse dt.Tables("FormMGT7") Is Nothing Then Return
+        dt.Tables("FormMGT7").TableName = "dataformmgt7"
+        gup()
     End Sub
     Friend WithEvents ShareB1Row01Txt As New TextBox
     Friend WithEvents ShareB1Row02Txt As New TextBox
@@ -377,9 +390,61 @@ Partial Class Frm_ShareHolding
     Private Sub guj(ByVal TagId As String, ByVal txt As TextBox)
         FillData(TagId, txt)
     End Sub
-    ''' <summary>Places the stored value and record id of a key in its box (the FillDataDefault lookup).</summary>
+    ''' <summary>
+    ''' Places the stored value and record id of a key in its box (the FillDataDefault lookup); while the
+    ''' screen is saved (Add_Data_Default) it queues the box under its key instead. BackDolTxt, whose change
+    ''' runs gup, is one of the boxes filled: a fill under way does not start another.
+    ''' </summary>
     Private Sub guk(ByVal TagId As String, ByVal txt As TextBox)
-        FillDataDefault(TagId, txt)
+        If m_Cells IsNot Nothing Then
+            m_Cells.Add(New KeyValuePair(Of String, TextBox)(TagId, txt))
+        ElseIf m_QueueKeys Then
+            Add_FillData(TagId, txt)
+        ElseIf Not m_Filling Then
+            m_Filling = True
+            FillDataDefault(TagId, txt)
+            m_Filling = False
+        End If
+    End Sub
+    Private m_QueueKeys, m_Filling As Boolean
+    Private m_Cells As List(Of KeyValuePair(Of String, TextBox))
+    ' The pattern on a scrollable page, Save and Close in a bar above it: each box gup fills sits in the row of its
+    ' key's row label and the column of its column label (a key that is one label's Tag alone: the first
+    ' column); the labels show their Tags.
+    Private Sub PlaceSharePattern()
+        Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}, bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Controls.Add(bar) : Controls.Add(page) : bar.BringToFront() : page.BringToFront() : Size = New Size(1000, 640)
+        Btn_Save.Text = "Save" : Btn_Cancel.Text = "Close"
+        Btn_Save.SetBounds(10, 8, 90, 26) : Btn_Cancel.SetBounds(110, 8, 90, 26)
+        bar.Controls.Add(Btn_Save) : bar.Controls.Add(Btn_Cancel)
+        Dim labels As New List(Of Control), rows As New List(Of Control), cols As New List(Of Control)
+        For Each c As Control In Controls
+            If TypeOf c.Tag Is String Then labels.Add(c)
+        Next
+        m_Cells = New List(Of KeyValuePair(Of String, TextBox))
+        gup()
+        For Each cell As KeyValuePair(Of String, TextBox) In m_Cells
+            Dim row As Control = Nothing, col As Control = Nothing
+            For Each r As Control In labels
+                For Each k As Control In labels
+                    If cell.Key = CStr(r.Tag) & CStr(k.Tag) Then row = r : col = k
+                Next
+            Next
+            If row Is Nothing Then row = labels.Find(Function(l) CStr(l.Tag) = cell.Key)
+            If Not rows.Contains(row) Then rows.Add(row)
+            If col IsNot Nothing AndAlso Not cols.Contains(col) Then cols.Add(col)
+            cell.Value.SetBounds(265 + If(col Is Nothing, 0, cols.IndexOf(col) + 1) * 95, 60 + rows.IndexOf(row) * 26, 90, 22)
+            page.Controls.Add(cell.Value)
+        Next
+        m_Cells = Nothing
+        ' Below the pattern: the investors' sheet, whose rows from 7 the save reads too.
+        WebSpreadsheet1.SetBounds(10, 70 + rows.Count * 26, 960, 300) : page.Controls.Add(WebSpreadsheet1)
+        For Each l As Control In labels
+            l.Text = CStr(l.Tag) : DirectCast(l, TextBox).ReadOnly = True
+            If rows.Contains(l) Then l.SetBounds(10, 60 + rows.IndexOf(l) * 26, 250, 22)
+            If cols.Contains(l) Then DirectCast(l, TextBox).Multiline = True : l.SetBounds(265 + (cols.IndexOf(l) + 1) * 95, 10, 90, 44)
+            page.Controls.Add(l)
+        Next
     End Sub
     ' The TextChanged handlers are also run directly, with no sender.
     Private Sub guw()

@@ -5418,3 +5418,13 @@ CREATE TRIGGER [TransofShare_tblApplicantTransaction_upd] AFTER UPDATE ON [Trans
     [ApplicationMasterIdTo] = NEW.[ApplicationMasterIdTo], [disnoTransfrm] = NEW.[disnoTransfrm], [disnoTransTo] = NEW.[disnoTransTo]
   WHERE [code] = NEW.[Id];
 END;
+-- h36
+-- Form 3B's two figures for a company and year, under the names its launcher (frm3B_btn) reads from the
+-- MBP-1 master data: F2B_ZIP the total employees, F2B_JUR the employees' remuneration.
+CREATE TABLE [Comp_TEMP] (
+  [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
+  [CompanyId] INT DEFAULT 0,
+  [Fyear] INT DEFAULT 0,
+  [F2B_ZIP] TEXT COLLATE NOCASE,
+  [F2B_JUR] TEXT COLLATE NOCASE
+);
