@@ -275,15 +275,15 @@ Public Class MBP_4_DALC
         Return result
     End Function
     ''' <summary>
-    ''' Deletes the rows of TAB_NAME_M4 with the given Ids (the rows taken out of the register's grid).
+    ''' Deletes the rows of TAB_NAME_M4 (or of the table named) with the given Ids (the rows taken out of the register's grid).
     ''' </summary>
-    Public Function DeleteIds(ByVal ids As List(Of Long)) As Boolean
+    Public Function DeleteIds(ByVal ids As List(Of Long), Optional ByVal table As String = Nothing) As Boolean
         Dim ConC As New ConClass(ConnectionString)
         Try
             If Not ConC.Open() Then Return False
             For Each id As Long In ids
                 Dim cmd As New OleDbCommand
-                cmd.CommandText = "delete from " & RegisterMBP_4.TAB_NAME_M4 & " where Id = ?"
+                cmd.CommandText = "delete from " & If(table, RegisterMBP_4.TAB_NAME_M4) & " where Id = ?"
                 cmd.Parameters.AddWithValue("?", id)
                 ConC.ExecuteNonQuery(cmd)
             Next

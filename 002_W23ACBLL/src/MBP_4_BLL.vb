@@ -136,9 +136,9 @@ Public Class MBP_4_BLL
     End Function
 
     ''' <summary>Deletes the company's register rows with the given Ids.</summary>
-    Public Function DeleteIds(ByVal ids As List(Of Long), ByVal compId As Integer) As Boolean
+    Public Function DeleteIds(ByVal ids As List(Of Long), ByVal compId As Integer, Optional ByVal table As String = Nothing) As Boolean
         Using dalc As New MBP_4_DALC(compId)
-            Return dalc.DeleteIds(ids)
+            Return dalc.DeleteIds(ids, table)
         End Using
     End Function
 

@@ -63,12 +63,15 @@ Partial Class RegisterMBP_4
     Friend amtgrntrecdash As Object
     Friend amtprojend As Object
     Friend amtprojgrntuse As Object
-    ''' <summary>Deletes from the register the rows listed last that are no longer in the grid.</summary>
+    ''' <summary>Deletes from the register the rows listed last that are no longer in their grid (both grids).</summary>
     Friend Sub DeleteFromDB()
-        If dtw Is Nothing OrElse dtw.Tables("tbl_RegisterMBP_4") Is Nothing Then Exit Sub
-        Dim kept = DgvDirconcerned.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(If(r.Cells(0).Value, 0L))).ToList()
-        Dim gone = dtw.Tables("tbl_RegisterMBP_4").Rows.Cast(Of DataRow)().Select(Function(d) CLng(d("Id"))).Where(Function(id) Not kept.Contains(id)).ToList()
-        If gone.Count > 0 Then RegisterMBP_4_BLL.DeleteIds(gone, P_User_info)
+        If dtw Is Nothing Then Exit Sub
+        For Each pair In {Tuple.Create("tbl_RegisterMBP_4", DgvDirconcerned), Tuple.Create("tbl_RegisterMBP_42", DataGridMBP_4ii)}
+            If dtw.Tables(pair.Item1) Is Nothing Then Continue For
+            Dim kept = pair.Item2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(If(r.Cells(0).Value, 0L))).ToList()
+            Dim gone = dtw.Tables(pair.Item1).Rows.Cast(Of DataRow)().Select(Function(d) CLng(d("Id"))).Where(Function(id) Not kept.Contains(id)).ToList()
+            If gone.Count > 0 Then RegisterMBP_4_BLL.DeleteIds(gone, P_User_info, pair.Item1)
+        Next
     End Sub
     ''' <summary>Puts the grids' rows into the BLL the save inserts from.</summary>
     Friend Sub SaveimageDB()
