@@ -159,6 +159,11 @@ Partial Public Class XMLdata_BLL
         Return GetData(Compid)
     End Function
 
+    ''' <summary>The company's details (GetData), which the share certificate print reads.</summary>
+    Public Function getAllData(ByVal Compid As Integer) As DataSet
+        Return GetData(Compid)
+    End Function
+
     ''' <summary>
     ''' The XBRL master data of a value type or of a form's map code. No table of the databases
     ''' holds it, so the DataSet comes back empty and the callers find no rows.

@@ -57,5 +57,52 @@ Namespace Registers
             Next
             Assert.Equal({"Vega Ltd", Nothing}, grid2.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
         End Sub
+        <Fact>
+        Public Sub LedgerFolioPrintsTheCertificateOfATickedSavedRow()
+            Dim bll As New W23ACBLL.AuthCapital_BLL
+            bll.DataAuthcapialMaster.shrclassname = "Equity A"
+            bll.DataAuthcapialMaster.NoofShare = 1000
+            bll.AddAuthcapialMaster()
+            bll.AddAuthCapital()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(ex, 1))
+            Dim db As New W23ACDALC.BaseDALC(1)
+            Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied) VALUES (1, 'A-1', 1, '100')", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '7', '1')", ex))
+            Dim allot As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
+            allot.DataShareBoardMeeting.AuthcapialMasterId = 1
+            allot.AddShareBoardMeeting_AsParent()
+            allot.DataShareAllotment.AuthcapialMasterId = 1
+            allot.DataShareAllotment.ShareAppMasterId = 1
+            allot.DataShareAllotment.ShareAllotted = 100
+            allot.DataShareAllotment.DateofAllotment = 20260501
+            allot.AddShareAllotment_AsChild()
+            allot.AddShareBoardMeeting_MBP1()
+            Assert.True(allot.Insert(ex, 1))
+            Dim frm = Open(New frm_LedgerFolio)
+            frm.Sendoption("Update", 0)
+            frm.Show()
+            Member(Of WebControl.WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
+            Pump()
+            ' The holder's name cell is clicked (it names the file) and the row ticked; Word is chosen.
+            Dim grid = Member(Of DataGridView)(frm, "grd_LedgerFolio")
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            frm.GetType().GetMethod("grd_LedgerFolio_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {grid, New DataGridViewCellEventArgs(1, 0)})
+            grid.Rows(0).Cells(0).Value = True
+            Member(Of RadioButton)(frm, "rbn_word").Checked = True
+            ' The print reads its template beside the program that runs it (here the test runner).
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Report"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Report", "ShareCertificate.rtf"), IO.Path.Combine(Application.StartupPath, "Report", "ShareCertificate.rtf"), True)
+            Dim made = IO.Path.Combine(Application.StartupPath, "reportexport", "ShareCertificate.rtf")
+            If IO.File.Exists(made) Then IO.File.Delete(made)
+            Member(Of Button)(frm, "btn_GenerateCertificate").PerformClick()
+            Pump()
+            ' The certificate is filled from the saved row (holder, shares, its ledger entry) and offered for saving.
+            Dim text = IO.File.ReadAllText(made)
+            Assert.Contains("This is to certify that {S Menon} is the registered holder of {100} fully paid-up shares", text)
+            Assert.DoesNotContain("\control", text)
+            Assert.Contains(Messages, Function(m) m.StartsWith("Save As"))
+        End Sub
     End Class
 End Namespace
