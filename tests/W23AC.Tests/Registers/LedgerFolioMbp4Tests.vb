@@ -90,19 +90,35 @@ Namespace Registers
             grid.CurrentCell = grid.Rows(0).Cells(1)
             frm.GetType().GetMethod("grd_LedgerFolio_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {grid, New DataGridViewCellEventArgs(1, 0)})
             grid.Rows(0).Cells(0).Value = True
-            Member(Of RadioButton)(frm, "rbn_word").Checked = True
+            Member(Of RadioButton)(frm, "rbn_PDF").Checked = True
             ' The print reads its template beside the program that runs it (here the test runner).
             IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Report"))
             IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Report", "ShareCertificate.rtf"), IO.Path.Combine(Application.StartupPath, "Report", "ShareCertificate.rtf"), True)
             Dim made = IO.Path.Combine(Application.StartupPath, "reportexport", "ShareCertificate.rtf")
             If IO.File.Exists(made) Then IO.File.Delete(made)
+            ' The save dialog that follows is answered with a file of the test's folder.
+            Dim pdf = IO.Path.Combine(Folder, "S Menon_Certificate.pdf")
+            Dim answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                            If f.GetType().FullName.Contains("CommonDialog") AndAlso f.Visible Then
+                                                answer.Stop()
+                                                Dim walk As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(walk(x)))
+                                                walk(f).OfType(Of ComboBox)().First(Function(c) c.Text.Contains("Certificate")).Text = pdf
+                                                walk(f).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Save").PerformClick()
+                                            End If
+                                        Next
+                                    End Sub
+            m_Closer.Stop()
+            answer.Start()
             Member(Of Button)(frm, "btn_GenerateCertificate").PerformClick()
+            answer.Dispose()
+            m_Closer.Start()
             Pump()
-            ' The certificate is filled from the saved row (holder, shares, its ledger entry) and offered for saving.
-            Dim text = IO.File.ReadAllText(made)
-            Assert.Contains("This is to certify that {S Menon} is the registered holder of {100} fully paid-up shares", text)
-            Assert.DoesNotContain("\control", text)
-            Assert.Contains(Messages, Function(m) m.StartsWith("Save As"))
+            ' The certificate is filled from the saved row (holder, shares, its ledger entry) and saved as PDF through Word.
+            Assert.DoesNotContain("\control", IO.File.ReadAllText(made))
+            Assert.True(IO.File.Exists(pdf), String.Join(" | ", Messages))
+            Assert.Contains("(This is to certify that S Menon is the registered holder of 100 fully paid-up shares", IO.File.ReadAllText(pdf))
         End Sub
     End Class
 End Namespace
