@@ -13,8 +13,9 @@ Partial Public Class ApplicantMaster_DALC
         MyBase.New(compId)
     End Sub
 
+    ''' <summary>The applicants, and their applications (ShareApplicationMaster: the amounts payable, paid and due).</summary>
     Public Function GetDataList(ByRef webex As BrasatiaException.BrasatiaException) As DataSet
-        Return GetApplicants("SELECT * FROM ApplicantMaster WHERE DelFlag=0 ORDER BY FirstApplicantName", webex)
+        Return GetApplicants("SELECT * FROM ApplicantMaster WHERE DelFlag=0 ORDER BY FirstApplicantName", webex, "SELECT * FROM ShareApplicationMaster")
     End Function
 
     Public Function GetDataListByMasterId(ByVal MasterId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
@@ -25,11 +26,12 @@ Partial Public Class ApplicantMaster_DALC
         Return GetApplicants("SELECT * FROM ApplicantMaster WHERE DelFlag=0 ORDER BY FirstApplicantName", webex)
     End Function
 
-    Private Function GetApplicants(ByVal Query As String, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
+    Private Function GetApplicants(ByVal Query As String, ByRef webex As BrasatiaException.BrasatiaException, Optional ByVal ApplicationsQuery As String = Nothing) As DataSet
         Dim ret_Ds As DataSet = Nothing
         Try
             mdic_ParamCondition = New Dictionary(Of String, String)
             mdic_ParamCondition.Add("ApplicantMaster", Query)
+            If ApplicationsQuery IsNot Nothing Then mdic_ParamCondition.Add("ShareApplicationMaster", ApplicationsQuery)
             ret_Ds = GetData(mdic_ParamCondition, webex)
         Catch ex As Exception
             webex.Message = "DBERR"

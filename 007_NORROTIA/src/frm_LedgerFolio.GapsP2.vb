@@ -1,8 +1,9 @@
 ' Members that frm_LedgerFolio uses and no piece declares, written from their callers.
 ' The table, column and filter names are the ones the data layer returns: the share classes
 ' (AuthCapital_BLL.GetDataList), the allotments (ShareAllotment_MBP1_BLL.GetDataList, the view AuthCapLst),
-' the folio settings, the ledger folios (GetDataListsplist as "tbl"), the applicants (ApplicantMaster).
-' Names still "" belong to steps off the generate-and-list path (transfers, certificates, amounts).
+' the folio settings, the ledger folios (GetDataListsplist as "tbl"), the applicants (ApplicantMaster) and
+' their applications' amounts (ShareApplicationMaster); the certificate template (Report) and its save dialog.
+' Names still "" belong to the transfer steps.
 Partial Public Class frm_LedgerFolio
     Private Const AllotTable As String = "SharecaptlList_ShareAllotment"
     Private Const AuthCapitalMasIdQuery As String = "AuthcapialMasterId="
@@ -45,8 +46,8 @@ Partial Public Class frm_LedgerFolio
     Private Const ApplicantUniqueNoQuery As String = "' AND UniqueIdentNo='"
     Private Const QuoteChar As String = "'"
     Private Const ApplicantNameQuery As String = "FirstApplicantName='"
-    Private Const Table_ApplicantShare As String = ""
-    Private Const ApplicantShareIdQuery As String = ""
+    Private Const Table_ApplicantShare As String = "ShareApplicationMaster"
+    Private Const ApplicantShareIdQuery As String = "ApplicantMasterId="
     Private Const CompanyApplicantUniquenumber As String = "UniqueIdentNo"
     Private Const CertificateModuleName As String = "ShareCertificate.rtf"
     Private Const SaveAsTitle As String = "Save As"
@@ -82,9 +83,9 @@ Partial Public Class frm_LedgerFolio
     Private Const RemainingShareFieldName As String = "RemainingShare"
     Private Const DateOfAllotmentFieldName As String = "DateofAllotment"
     Private Const FolioSettingNotFoundMsg As String = "Folio, certificate and distinctive number settings not found for this class of shares."
-    Private Const AmtPayableFieldName As String = ""
-    Private Const AmtpaidFieldName As String = ""
-    Private Const AmtDueFieldName As String = ""
+    Private Const AmtPayableFieldName As String = "SAppl_Amt_Pable"
+    Private Const AmtpaidFieldName As String = "SAppl_Amt_Paid"
+    Private Const AmtDueFieldName As String = "SAppl_Amt_Due"
     Private Const ShareSettingTable As String = "ShareFolioSetting"
     Private Const DistinctiveNoFromFieldName As String = "ShareDistinctNo"
     Private Const CertificNoFromFieldName As String = "ShareCertificNo"

@@ -58,7 +58,7 @@ Namespace Registers
             Assert.Equal({"Vega Ltd", Nothing}, grid2.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
         End Sub
         <Fact>
-        Public Sub LedgerFolioPrintsTheCertificateOfATickedSavedRow()
+        Public Sub LedgerFolioWritesTheAmountsAndPrintsTheCertificateOfATickedSavedRow()
             Dim bll As New W23ACBLL.AuthCapital_BLL
             bll.DataAuthcapialMaster.shrclassname = "Equity A"
             bll.DataAuthcapialMaster.NoofShare = 1000
@@ -68,7 +68,7 @@ Namespace Registers
             Assert.True(bll.Insert(ex, 1))
             Dim db As New W23ACDALC.BaseDALC(1)
             Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied) VALUES (1, 'A-1', 1, '100')", ex))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied, SAppl_Amt_Pable, SAppl_Amt_Paid, SAppl_Amt_Due) VALUES (1, 'A-1', 1, '100', 1000, 600, 400)", ex))
             Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '7', '1')", ex))
             Dim allot As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
             allot.DataShareBoardMeeting.AuthcapialMasterId = 1
@@ -85,6 +85,9 @@ Namespace Registers
             frm.Show()
             Member(Of WebControl.WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
             Pump()
+            ' The certificate made for the allotment carries the application's amounts payable, paid and due.
+            Dim made = Rows("SELECT * FROM ShareLedgerFolio").Rows(0)
+            Assert.Equal({1000.0, 600.0, 400.0}, {CDbl(made("Amtpayble")), CDbl(made("AmtPaid")), CDbl(made("Amtdue"))})
             ' The holder's name cell is clicked (it names the file) and the row ticked; Word is chosen.
             Dim grid = Member(Of DataGridView)(frm, "grd_LedgerFolio")
             grid.CurrentCell = grid.Rows(0).Cells(1)
@@ -94,8 +97,8 @@ Namespace Registers
             ' The print reads its template beside the program that runs it (here the test runner).
             IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Report"))
             IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Report", "ShareCertificate.rtf"), IO.Path.Combine(Application.StartupPath, "Report", "ShareCertificate.rtf"), True)
-            Dim made = IO.Path.Combine(Application.StartupPath, "reportexport", "ShareCertificate.rtf")
-            If IO.File.Exists(made) Then IO.File.Delete(made)
+            Dim filled = IO.Path.Combine(Application.StartupPath, "reportexport", "ShareCertificate.rtf")
+            If IO.File.Exists(filled) Then IO.File.Delete(filled)
             ' The save dialog that follows is answered with a file of the test's folder.
             Dim pdf = IO.Path.Combine(Folder, "S Menon_Certificate.pdf")
             Dim answer As New Timer With {.Interval = 100}
@@ -116,7 +119,7 @@ Namespace Registers
             m_Closer.Start()
             Pump()
             ' The certificate is filled from the saved row (holder, shares, its ledger entry) and saved as PDF through Word.
-            Assert.DoesNotContain("\control", IO.File.ReadAllText(made))
+            Assert.DoesNotContain("\control", IO.File.ReadAllText(filled))
             Assert.True(IO.File.Exists(pdf), String.Join(" | ", Messages))
             Assert.Contains("(This is to certify that S Menon is the registered holder of 100 fully paid-up shares", IO.File.ReadAllText(pdf))
         End Sub
