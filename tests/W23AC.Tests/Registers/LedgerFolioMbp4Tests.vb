@@ -88,7 +88,7 @@ Namespace Registers
             ' The certificate made for the allotment carries the application's amounts payable, paid and due.
             Dim made = Rows("SELECT * FROM ShareLedgerFolio").Rows(0)
             Assert.Equal({1000.0, 600.0, 400.0}, {CDbl(made("Amtpayble")), CDbl(made("AmtPaid")), CDbl(made("Amtdue"))})
-            ' The holder's name cell is clicked (it names the file) and the row ticked; Word is chosen.
+            ' The holder's name cell is clicked (it names the file) and the row ticked; PDF is chosen.
             Dim grid = Member(Of DataGridView)(frm, "grd_LedgerFolio")
             grid.CurrentCell = grid.Rows(0).Cells(1)
             frm.GetType().GetMethod("grd_LedgerFolio_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {grid, New DataGridViewCellEventArgs(1, 0)})
@@ -102,7 +102,11 @@ Namespace Registers
             ' The save dialog that follows is answered with a file of the test's folder.
             Dim pdf = IO.Path.Combine(Folder, "S Menon_Certificate.pdf")
             Dim answer As New Timer With {.Interval = 100}
+            Dim ticks = 0
             AddHandler answer.Tick, Sub()
+                                        ' Should no dialog come, the message-box closer takes over again.
+                                        ticks += 1
+                                        If ticks > 50 Then answer.Stop() : m_Closer.Start()
                                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                                             If f.GetType().FullName.Contains("CommonDialog") AndAlso f.Visible Then
                                                 answer.Stop()
