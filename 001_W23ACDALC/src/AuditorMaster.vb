@@ -474,5 +474,32 @@ Public Class AuditorMaster
     End Function
 #End Region
 
-
+    ''' <summary>
+    ''' Writes the auditors of an imported AOC-4 filing into AuditorFilingDetail, each row (auditor
+    ''' name, SRN, opinion flag, willingness, difficulty, engagement partner, audit software name and
+    ''' flags, date) linked to the auditor master row of that display name.
+    ''' </summary>
+    Public Function InsertFilingDetails(ByVal rows As ArrayList) As Boolean
+        Dim con As New ConClass(ConString)
+        Dim ok As Boolean = False
+        Try
+            If con.Open() AndAlso con.BeginTransaction() Then
+                ok = True
+                For Each values As Object() In rows
+                    Dim cmd As New OleDbCommand("INSERT INTO [AuditorFilingDetail] ([AuditorMasId], [AuditorName], [SRN], [FlagAud], [WillThisYear], [DiffDesc], [EngagementName], [SoftwareName], [FlagSoftware], [FlagOpnEcn1], [FlagOpnEcn2], [DateOpnEcn1]) VALUES ((SELECT MAX([id]) FROM [AuditorMaster] WHERE [display_name] = ?), ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)")
+                    cmd.Parameters.AddWithValue("@Name", values(0))
+                    For Each v As Object In values
+                        cmd.Parameters.AddWithValue("@V", If(v, ""))
+                    Next
+                    If con.ExecuteNonQuery(cmd) <= 0 Then ok = False : Exit For
+                Next
+            End If
+        Catch ex As Exception
+            ok = False
+        Finally
+            If ok Then ok = con.Commit() Else con.RollBack()
+            con.Close()
+        End Try
+        Return ok
+    End Function
 End Class

@@ -1070,6 +1070,12 @@ Public Class GetRemotClassObject
         Auditorlist_Insert = obj.Insert(alist_AuditMaster, webexception)
         obj.Dispose()
     End Function
+    ''' <summary>The auditors of an imported AOC-4 filing (AuditorMaster.InsertFilingDetails).</summary>
+    Public Function Auditorlist_InsertFilingDetails(ByVal rows As ArrayList, ByVal CompId As Integer) As Boolean
+        Dim obj As New AuditorMaster(CompId)
+        Auditorlist_InsertFilingDetails = obj.InsertFilingDetails(rows)
+        obj.Dispose()
+    End Function
 #End Region
 #Region "AuditorList_GetAuditorData"
     ''' <summary>

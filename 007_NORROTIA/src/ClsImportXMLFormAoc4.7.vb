@@ -22,11 +22,6 @@ Partial Public Class ClsImportXMLFormAoc4
     ''' </summary>
     Private dsTableSRN As DataSet
     ''' <summary>
-    ''' The second pass of runSecondAOCTwoCombined reads its AuditorMaster table to turn each
-    ''' auditor name into the ParameterPK stored as AuditorMasId.
-    ''' </summary>
-    Private dsCodeList As DataSet
-    ''' <summary>
     ''' Financial year written into every Fyear and FlagN1 field, so it must be set before any run
     ''' method is called.
     ''' </summary>
@@ -207,11 +202,11 @@ Partial Public Class ClsImportXMLFormAoc4
                 bllGeneralInfo = New GeneralInfo_BLL
                 For Each node As XmlNode In listDataAOC2(0).ChildNodes
                     If node.Item("AuditorCapacityTypeOpinionExpression") IsNot Nothing Then
-                        Dim rowsAuditor As DataRow() = dsCodeList.Tables("AuditorMaster").Select("AuditorName ='" & Replace(node.Item("AuditorCapacityTypeOpinionExpression").InnerText, "'", "''") & "'")
+                        Dim rowsAuditor As DataRow() = dsCodeList.Tables("AuditorMaster").Select("auditor_name ='" & Replace(node.Item("AuditorCapacityTypeOpinionExpression").InnerText, "'", "''") & "'")
                         For Each nodeSRN In rowsAuditor
                             ' ParameterPK is passed through ReplaceCharIllegalXML with "Integer"
                             ' before CInt converts it to the auditor master id.
-                            bllGeneralInfo.data_AudSRN.AuditorMasId = CInt(ReplaceCharIllegalXML(nodeSRN("ParameterPK").ToString(), "Integer"))
+                            bllGeneralInfo.data_AudSRN.AuditorMasId = CInt(ReplaceCharIllegalXML(nodeSRN("id").ToString(), "Integer"))
                             If node.Item("AuditorCapacityTypeOpinionExpression") IsNot Nothing Then
                                 bllGeneralInfo.data_AudSRN.SRN = ReplaceCharIllegalXML(node.Item("AuditorNameText").InnerText, "String")
                             End If

@@ -67,7 +67,11 @@ Partial Class ClsImportXMLFormAoc4
         Public Const NCYear As String = "NCYear"
         Public Const RecordId As String = "RecordId"
     End Class
+    ' The auditors of the filing (names, opinion, audit software, SRNs), under the filing's year.
     Friend Sub Funauditor_INFO()
+        uploadFile = xmlRocApproval
+        flag = liFinYear
+        runSecondAOCTwoCombined()
     End Sub
     Friend Sub FunBalancesheet()
     End Sub
@@ -101,8 +105,33 @@ Partial Class ClsImportXMLFormAoc4
         If nodes.Count = 0 Then Return ""
         Return nodes.Item(0).InnerText
     End Function
+    ' The SRNs saved for the year as getSRN reads them (table AuditorSRN): each beside its auditor's
+    ' name and display name from the auditor master.
     Friend Sub FunLoadMasterData()
+        Dim auditors As DataTable = New W23ACBLL.AuditorMaster().GetAuditordata(_LocalTmpCompId).Tables("AuditorMaster")
+        Dim srns As DataTable = New W23ACBLL.GeneralInfo_BLL().GetSigninSRN(liFinYear, _LocalTmpCompId).Tables("tblAuditorSRN")
+        Dim t As New DataTable("AuditorSRN")
+        t.Columns.Add("AuditorName") : t.Columns.Add("ProfessionFormalName") : t.Columns.Add("SRN")
+        If auditors IsNot Nothing AndAlso srns IsNot Nothing Then
+            For Each r As DataRow In srns.Rows
+                For Each a As DataRow In auditors.Select("id = " & CInt(Val(r("AuditorMasId").ToString)))
+                    t.Rows.Add(a("auditor_name"), a("display_name"), r("SRN"))
+                Next
+            Next
+        End If
+        dsTableSRN = New DataSet
+        dsTableSRN.Tables.Add(t)
     End Sub
+    ''' <summary>
+    ''' The second pass of runSecondAOCTwoCombined reads its AuditorMaster table to turn each
+    ''' auditor name into the id stored as AuditorMasId; read when asked, so it holds the auditors
+    ''' the first pass has just written.
+    ''' </summary>
+    Private ReadOnly Property dsCodeList As DataSet
+        Get
+            Return New W23ACBLL.AuditorMaster().GetAuditordata(_LocalTmpCompId)
+        End Get
+    End Property
     Friend Sub funOtherinfo()
     End Sub
     Friend Sub funPocketFrom()

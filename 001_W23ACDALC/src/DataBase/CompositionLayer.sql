@@ -5286,3 +5286,7 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
+-- h31
+-- The auditors of an imported AOC-4 filing (AuditorMaster.InsertFilingDetails): each linked to its auditor
+-- master row, with its SRN, opinion flag, willingness, difficulty, engagement partner and audit software.
+CREATE TABLE [AuditorFilingDetail] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [AuditorMasId] INT DEFAULT 0, [AuditorName] TEXT COLLATE NOCASE, [SRN] TEXT COLLATE NOCASE, [FlagAud] INT DEFAULT 0, [WillThisYear] TEXT COLLATE NOCASE, [DiffDesc] TEXT COLLATE NOCASE, [EngagementName] TEXT COLLATE NOCASE, [SoftwareName] TEXT COLLATE NOCASE, [FlagSoftware] TEXT COLLATE NOCASE, [FlagOpnEcn1] TEXT COLLATE NOCASE, [FlagOpnEcn2] TEXT COLLATE NOCASE, [DateOpnEcn1] INT DEFAULT 0);
