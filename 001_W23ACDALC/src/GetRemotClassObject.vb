@@ -724,6 +724,12 @@ Public Class GetRemotClassObject
     End Function
 #End Region
 
+    ''' <summary>The AOC-4 XML layout with the values saved for the year and form type.</summary>
+    Public Function GetData_XmlStructure_FormAOC4(ByVal Fyear As Integer, ByVal FormType As String) As DataSet
+        Dim obj As New XmlStructureMas_DALC
+        GetData_XmlStructure_FormAOC4 = obj.GetData_XmlStructure_FormAOC4(Fyear, FormType)
+        obj.Dispose()
+    End Function
 #Region "GetData_XmlStructure_Form23ACA"
     ''' <summary>
     ''' Year-specific 23ACA structure. Its 23AC neighbour below takes no year.

@@ -1851,4 +1851,24 @@ Public Class XmlStructureMas_DALC
 
 #End Region
 
+    ''' <summary>
+    ''' The AOC-4 XML layout (XMLAOC4Data) with the values saved for the year and form type, under the
+    ''' name the AOC-4 XML writer walks ("data").
+    ''' </summary>
+    Public Function GetData_XmlStructure_FormAOC4(ByVal Fyear As Integer, ByVal FormType As String) As DataSet
+        Dim xmlds As New DataSet
+        Dim con As New ConClass(DatabaseSetup.DBXmlTemplate)
+        Try
+            If con.Open() = True Then
+                Dim cmd As New Data.OleDb.OleDbCommand
+                cmd.Parameters.AddWithValue("@Fyear", Fyear.ToString)
+                cmd.Parameters.AddWithValue("@FormType", FormType)
+                xmlds = con.GetDataSet(cmd, New ArrayList From {"select * from XMLAOC4Data where Fyear is null or (Fyear = ? and FlagC1 = ?)"}, New ArrayList From {"data"})
+            End If
+        Catch ex As Exception
+        Finally
+            con.Close()
+        End Try
+        Return xmlds
+    End Function
 End Class

@@ -1497,4 +1497,10 @@ Partial Public Class XmlStructureMas_BLL
         Return ds
     End Function
 
+    ''' <summary>The AOC-4 XML layout with the values saved for the year and form type (table "data").</summary>
+    Public Function GetData_XmlStructure_FormAOC4(ByVal Fyear As Integer, ByVal FormType As String) As DataSet
+        Dim remote As New W23ACDALC.GetRemotClassObject
+        GetData_XmlStructure_FormAOC4 = remote.GetData_XmlStructure_FormAOC4(Fyear, FormType)
+        remote.Dispose()
+    End Function
 End Class

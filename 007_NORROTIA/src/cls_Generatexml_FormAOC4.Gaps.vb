@@ -15,6 +15,10 @@ Partial Class cls_Generatexml_FormAOC4
         ' One tab per nesting level of the XML being written.
         Return New String(ControlChars.Tab, Math.Max(0, CInt(Conversion.Val(level))))
     End Function
+    ' The rows GenerateXml walks: the AOC-4 layout with the values saved for the year and form type.
+    Friend Sub GetXmlData(ByVal formType As String)
+        dsData = New W23ACBLL.XmlStructureMas_BLL().GetData_XmlStructure_FormAOC4(FYear, formType)
+    End Sub
     ' The company the AOC-4 data is read for: the company worked on.
     Friend ReadOnly Property AppName As Integer
         Get

@@ -54,7 +54,17 @@ Partial Class frm_GenerateXmlNew
     Private Function FunctionShowdirect(ByVal p1 As Object) As Object
         Return Nothing
     End Function
+    ' The AOC-4 XML of the values saved on this screen for the year chosen, written beside the program
+    ' (XmlData_<date-time>.xml, as GenerateXmlAbredam names it); its summary then opens.
     Private Sub GenerateXml()
+        Dim strXmlPath As String = Application.StartupPath & "\XmlData_" & DateTime.Now.ToString("ddMMyyyyHHmmss") & ".xml"
+        Dim objGenerateXml As New cls_Generatexml_FormAOC4(frmid)
+        objGenerateXml.GetXmlData(CStr(strFormtype))
+        objGenerateXml.GenerateXml(strXmlPath)
+        Dim frm As New frm_ViewSummary
+        frm.MdiParent = MdiParent
+        frm.Sendoption("AOC4", objGenerateXml.Summary, strXmlPath, Application.StartupPath & "\clientdb\reg.mdf", "")
+        frm.Show()
     End Sub
     Friend NotInheritable Class GenerateXmlDa
         Public Shared Function AddquoteIn(ParamArray args() As Object) As Object
@@ -92,7 +102,7 @@ Partial Class frm_GenerateXmlNew
         Public Shared MsgBoxPromtMessage As Object
     End Class
     Private Const Manual_Sign As String = "Manual Sign"
-    Private Msg_save As Object
+    Private Const Msg_save As String = "Data saved successfully."
     Private NAME_REP_OBJECTINFOR As Object
     Private Const Net_Images_Filing_Electronically_using_digital_Signature_Certificate As String = "Net Images Filing Electronically using Digital Signature Certificate"
     Private ObjGenInfldsignPrev As Object
@@ -143,21 +153,26 @@ Partial Class frm_GenerateXmlNew
     End Class
     Private Sub UpdateGridviewCell(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object)
     End Sub
-    Private VAL_CHECKED As Object
-    Private VAL_CHOICE_1 As Object
-    Private VAL_CHOICE_2 As Object
-    Private VAL_CHOICE_3 As Object
-    Private VAL_FIRST As Object
-    Private VAL_NONE As Object
-    Private VAL_OPT1 As Object
-    Private VAL_OPT2 As Object
-    Private VAL_OPT3 As Object
-    Private VAL_OPT_NONE As Object
-    Private VAL_SECOND As Object
-    Private VAL_SELECTED As Object
-    Private VAL_UNCHECKED As Object
-    Private Function ValidateTab1Controls() As Object
-        Return Nothing
+    Private Const VAL_CHECKED As String = "1"
+    Private Const VAL_CHOICE_1 As String = "1"
+    Private Const VAL_CHOICE_2 As String = "2"
+    Private Const VAL_CHOICE_3 As String = "3"
+    Private Const VAL_FIRST As String = "1"
+    Private Const VAL_NONE As String = ""
+    Private Const VAL_OPT1 As String = "1"
+    Private Const VAL_OPT2 As String = "2"
+    Private Const VAL_OPT3 As String = "3"
+    Private Const VAL_OPT_NONE As String = ""
+    Private Const VAL_SECOND As String = "2"
+    Private Const VAL_SELECTED As String = "1"
+    Private Const VAL_UNCHECKED As String = "0"
+    ' The XML is made for a company and a year chosen.
+    Private Function ValidateTab1Controls() As Boolean
+        If CLSCompny.c_CompId <= 0 OrElse frmid <= 0 Then
+            MessageBox.Show("Choose the company and the financial year first.", gAppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return False
+        End If
+        Return True
     End Function
     Private XMLDataMas_Value As Object
     Private XMLDataMas_Value_FieldId As Object
@@ -201,34 +216,34 @@ Partial Class frm_GenerateXmlNew
     Private __nf898c58a70e17247525fa315 As Object
     Friend WithEvents cmbApprovalStatus As New ComboBox
     Friend WithEvents cmbFormStatus As New ComboBox
-    Private ctlCompany14 As Object
-    Private ctlCompany14b As Object
-    Private ctlCompany15 As Object
-    Private ctlInfo01 As Object
-    Private ctlInfo02 As Object
-    Private ctlInfo03 As Object
-    Private ctlInfo04 As Object
-    Private ctlInfo05 As Object
-    Private ctlInfo06 As Object
-    Private ctlInfo07 As Object
-    Private ctlInfo08 As Object
-    Private ctlInfo09 As Object
-    Private ctlInfo10 As Object
-    Private ctlInfo11 As Object
-    Private ctlInfo12 As Object
-    Private ctlInfo13 As Object
-    Private ctlInfo16 As Object
-    Private ctlInfo21 As Object
-    Private ctlInfo27 As Object
-    Private ctlInfo28 As Object
-    Private ctlInfo32 As Object
-    Private ctlInfo33 As Object
-    Private ctlInfo34 As Object
-    Private ctlInfo35 As Object
-    Private ctlInfo36 As Object
-    Private ctlInfo38 As Object
-    Private ctlInfo42 As Object
-    Private ctlInfo44 As Object
+    Friend WithEvents ctlCompany14 As New RadioButton
+    Friend WithEvents ctlCompany14b As New RadioButton
+    Friend WithEvents ctlCompany15 As New TextBox
+    Friend WithEvents ctlInfo01 As New DateTimePicker
+    Friend WithEvents ctlInfo02 As New DateTimePicker
+    Friend WithEvents ctlInfo03 As New DateTimePicker
+    Friend WithEvents ctlInfo04 As New DateTimePicker
+    Friend WithEvents ctlInfo05 As New DateTimePicker
+    Friend WithEvents ctlInfo06 As New DateTimePicker
+    Friend WithEvents ctlInfo07 As New DateTimePicker
+    Friend WithEvents ctlInfo08 As New DateTimePicker
+    Friend WithEvents ctlInfo09 As New DateTimePicker
+    Friend WithEvents ctlInfo10 As New DateTimePicker
+    Friend WithEvents ctlInfo11 As New DateTimePicker
+    Friend WithEvents ctlInfo12 As New DateTimePicker
+    Friend WithEvents ctlInfo13 As New DateTimePicker
+    Friend WithEvents ctlInfo16 As New DateTimePicker
+    Friend WithEvents ctlInfo21 As New DateTimePicker
+    Friend WithEvents ctlInfo27 As New DateTimePicker
+    Friend WithEvents ctlInfo28 As New DateTimePicker
+    Friend WithEvents ctlInfo32 As New DateTimePicker
+    Friend WithEvents ctlInfo33 As New DateTimePicker
+    Friend WithEvents ctlInfo34 As New DateTimePicker
+    Friend WithEvents ctlInfo35 As New DateTimePicker
+    Friend WithEvents ctlInfo36 As New DateTimePicker
+    Friend WithEvents ctlInfo38 As New DateTimePicker
+    Friend WithEvents ctlInfo42 As New DateTimePicker
+    Friend WithEvents ctlInfo44 As New DateTimePicker
     Private Const e_form_digital_signature_sign As String = "E-form Digital Signature Sign"
     Private enumAmount1 As Object
     Private enumDescription As Object
@@ -238,68 +253,73 @@ Partial Class frm_GenerateXmlNew
     Private enumNonNumeric As Object
     Private enumTrue As Object
     Private frmid As Integer
-    Private gDbConnection As Object
+    ' The company the save writes for (GeneralInfo_BLL.Insert takes the company id).
+    Private ReadOnly Property gDbConnection As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private Sub getauditordetails(ByVal p1 As Object)
     End Sub
-    Friend WithEvents lblCompany01 As New Label
-    Friend WithEvents lblCompany02 As New Label
-    Friend WithEvents lblCompany03 As New Label
-    Friend WithEvents lblCompany04 As New Label
-    Friend WithEvents lblCompany05 As New Label
-    Friend WithEvents lblCompany06 As New Label
-    Friend WithEvents lblCompany09 As New Label
-    Friend WithEvents lblCompany10 As New Label
-    Friend WithEvents lblCompany11 As New Label
-    Friend WithEvents lblCompany12 As New Label
-    Friend WithEvents lblCompany13 As New Label
-    Friend WithEvents lblCompany14 As New Label
-    Friend WithEvents lblCompany15 As New Label
-    Friend WithEvents lblCountry As New Label
-    Friend WithEvents lblInfo01 As New Label
-    Friend WithEvents lblInfo02 As New Label
-    Friend WithEvents lblInfo03 As New Label
-    Friend WithEvents lblInfo04 As New Label
-    Friend WithEvents lblInfo05 As New Label
-    Friend WithEvents lblInfo06 As New Label
-    Friend WithEvents lblInfo07 As New Label
-    Friend WithEvents lblInfo08 As New Label
-    Friend WithEvents lblInfo09 As New Label
-    Friend WithEvents lblInfo10 As New Label
-    Friend WithEvents lblInfo11 As New Label
-    Friend WithEvents lblInfo12 As New Label
-    Friend WithEvents lblInfo13 As New Label
-    Friend WithEvents lblInfo14 As New Label
-    Friend WithEvents lblInfo15 As New Label
-    Friend WithEvents lblInfo16 As New Label
-    Friend WithEvents lblInfo17 As New Label
-    Friend WithEvents lblInfo18 As New Label
-    Friend WithEvents lblInfo19 As New Label
-    Friend WithEvents lblInfo20 As New Label
-    Friend WithEvents lblInfo21 As New Label
-    Friend WithEvents lblInfo22 As New Label
-    Friend WithEvents lblInfo23 As New Label
-    Friend WithEvents lblInfo24 As New Label
-    Friend WithEvents lblInfo25 As New Label
-    Friend WithEvents lblInfo26 As New Label
-    Friend WithEvents lblInfo27 As New Label
-    Friend WithEvents lblInfo28 As New Label
-    Friend WithEvents lblInfo29 As New Label
-    Friend WithEvents lblInfo30 As New Label
-    Friend WithEvents lblInfo31 As New Label
-    Friend WithEvents lblInfo32 As New Label
-    Friend WithEvents lblInfo33 As New Label
-    Friend WithEvents lblInfo34 As New Label
-    Friend WithEvents lblInfo35 As New Label
-    Friend WithEvents lblInfo36 As New Label
-    Friend WithEvents lblInfo37 As New Label
-    Friend WithEvents lblInfo38 As New Label
-    Friend WithEvents lblInfo40 As New Label
-    Friend WithEvents lblInfo41 As New Label
-    Friend WithEvents lblInfo42 As New Label
-    Friend WithEvents lblInfo43 As New Label
-    Friend WithEvents lblInfo44 As New Label
-    Friend WithEvents lblInfo45 As New Label
-    Friend WithEvents lblProvince As New Label
+    Friend WithEvents lblCompany01 As New Label With {.Tag = "Company01"}
+    Friend WithEvents lblCompany02 As New Label With {.Tag = "Company02"}
+    Friend WithEvents lblCompany03 As New Label With {.Tag = "Company03"}
+    Friend WithEvents lblCompany04 As New Label With {.Tag = "Company04"}
+    Friend WithEvents lblCompany05 As New Label With {.Tag = "Company05"}
+    Friend WithEvents lblCompany06 As New Label With {.Tag = "Company06"}
+    Friend WithEvents lblCompany09 As New Label With {.Tag = "Company09"}
+    Friend WithEvents lblCompany10 As New Label With {.Tag = "Company10"}
+    Friend WithEvents lblCompany11 As New Label With {.Tag = "Company11"}
+    Friend WithEvents lblCompany12 As New Label With {.Tag = "Company12"}
+    Friend WithEvents lblCompany13 As New Label With {.Tag = "Company13"}
+    Friend WithEvents lblCompany14 As New Label With {.Tag = "Company14"}
+    Friend WithEvents lblCompany15 As New Label With {.Tag = "Company15"}
+    Friend WithEvents lblCountry As New Label With {.Tag = "Country"}
+    Friend WithEvents lblInfo01 As New Label With {.Tag = "Info01"}
+    Friend WithEvents lblInfo02 As New Label With {.Tag = "Info02"}
+    Friend WithEvents lblInfo03 As New Label With {.Tag = "Info03"}
+    Friend WithEvents lblInfo04 As New Label With {.Tag = "Info04"}
+    Friend WithEvents lblInfo05 As New Label With {.Tag = "Info05"}
+    Friend WithEvents lblInfo06 As New Label With {.Tag = "Info06"}
+    Friend WithEvents lblInfo07 As New Label With {.Tag = "Info07"}
+    Friend WithEvents lblInfo08 As New Label With {.Tag = "Info08"}
+    Friend WithEvents lblInfo09 As New Label With {.Tag = "Info09"}
+    Friend WithEvents lblInfo10 As New Label With {.Tag = "Info10"}
+    Friend WithEvents lblInfo11 As New Label With {.Tag = "Info11"}
+    Friend WithEvents lblInfo12 As New Label With {.Tag = "Info12"}
+    Friend WithEvents lblInfo13 As New Label With {.Tag = "Info13"}
+    Friend WithEvents lblInfo14 As New Label With {.Tag = "Info14"}
+    Friend WithEvents lblInfo15 As New Label With {.Tag = "Info15"}
+    Friend WithEvents lblInfo16 As New Label With {.Tag = "Info16"}
+    Friend WithEvents lblInfo17 As New Label With {.Tag = "Info17"}
+    Friend WithEvents lblInfo18 As New Label With {.Tag = "Info18"}
+    Friend WithEvents lblInfo19 As New Label With {.Tag = "Info19"}
+    Friend WithEvents lblInfo20 As New Label With {.Tag = "Info20"}
+    Friend WithEvents lblInfo21 As New Label With {.Tag = "Info21"}
+    Friend WithEvents lblInfo22 As New Label With {.Tag = "Info22"}
+    Friend WithEvents lblInfo23 As New Label With {.Tag = "Info23"}
+    Friend WithEvents lblInfo24 As New Label With {.Tag = "Info24"}
+    Friend WithEvents lblInfo25 As New Label With {.Tag = "Info25"}
+    Friend WithEvents lblInfo26 As New Label With {.Tag = "Info26"}
+    Friend WithEvents lblInfo27 As New Label With {.Tag = "Info27"}
+    Friend WithEvents lblInfo28 As New Label With {.Tag = "Info28"}
+    Friend WithEvents lblInfo29 As New Label With {.Tag = "Info29"}
+    Friend WithEvents lblInfo30 As New Label With {.Tag = "Info30"}
+    Friend WithEvents lblInfo31 As New Label With {.Tag = "Info31"}
+    Friend WithEvents lblInfo32 As New Label With {.Tag = "Info32"}
+    Friend WithEvents lblInfo33 As New Label With {.Tag = "Info33"}
+    Friend WithEvents lblInfo34 As New Label With {.Tag = "Info34"}
+    Friend WithEvents lblInfo35 As New Label With {.Tag = "Info35"}
+    Friend WithEvents lblInfo36 As New Label With {.Tag = "Info36"}
+    Friend WithEvents lblInfo37 As New Label With {.Tag = "Info37"}
+    Friend WithEvents lblInfo38 As New Label With {.Tag = "Info38"}
+    Friend WithEvents lblInfo40 As New Label With {.Tag = "Info40"}
+    Friend WithEvents lblInfo41 As New Label With {.Tag = "Info41"}
+    Friend WithEvents lblInfo42 As New Label With {.Tag = "Info42"}
+    Friend WithEvents lblInfo43 As New Label With {.Tag = "Info43"}
+    Friend WithEvents lblInfo44 As New Label With {.Tag = "Info44"}
+    Friend WithEvents lblInfo45 As New Label With {.Tag = "Info45"}
+    Friend WithEvents lblProvince As New Label With {.Tag = "Province"}
     Private myGlobal As Object
     Private Sub ngu(ByVal p1 As Object, ByVal p2 As Object, Optional ByVal p3 As Object = Nothing)
     End Sub
@@ -371,22 +391,22 @@ Partial Class frm_GenerateXmlNew
             Return CheckNullValue(value, defaultValue)
         End Function
     End Class
-    Private rdoInfo29a As Object
-    Private rdoInfo29b As Object
-    Private rdoInfo29c As Object
-    Private rdoInfo30a As Object
-    Private rdoInfo30b As Object
-    Private rdoInfo30c As Object
-    Private rdoInfo31a As Object
-    Private rdoInfo31b As Object
-    Private rdoInfo31c As Object
-    Private rdoInfo37a As Object
-    Private rdoInfo37b As Object
-    Private rdoInfo37c As Object
-    Private rdoInfo40a As Object
-    Private rdoInfo40b As Object
-    Private rdoInfo41a As Object
-    Private rdoInfo41b As Object
+    Friend WithEvents rdoInfo29a As New RadioButton
+    Friend WithEvents rdoInfo29b As New RadioButton
+    Friend WithEvents rdoInfo29c As New RadioButton
+    Friend WithEvents rdoInfo30a As New RadioButton
+    Friend WithEvents rdoInfo30b As New RadioButton
+    Friend WithEvents rdoInfo30c As New RadioButton
+    Friend WithEvents rdoInfo31a As New RadioButton
+    Friend WithEvents rdoInfo31b As New RadioButton
+    Friend WithEvents rdoInfo31c As New RadioButton
+    Friend WithEvents rdoInfo37a As New RadioButton
+    Friend WithEvents rdoInfo37b As New RadioButton
+    Friend WithEvents rdoInfo37c As New RadioButton
+    Friend WithEvents rdoInfo40a As New RadioButton
+    Friend WithEvents rdoInfo40b As New RadioButton
+    Friend WithEvents rdoInfo41a As New RadioButton
+    Friend WithEvents rdoInfo41b As New RadioButton
     Private strFormtype As Object
     Friend WithEvents tbpBasicData As New TabPage
     Friend WithEvents tbpCompanyDetails As New TabPage

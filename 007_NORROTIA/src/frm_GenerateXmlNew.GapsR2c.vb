@@ -21,8 +21,11 @@ Partial Public Class frm_GenerateXmlNew
         End Sub
     End Class
 
-    ''' <summary>Saving the form is the general-information save, which ends in the single Insert.</summary>
+    ''' <summary>Saving the form is the general-information save, which ends in the single Insert: its
+    ''' items go under the year chosen and the screen's form type, as LoadformData reads them.</summary>
     Private Sub SaveDetails()
+        intFyear = frmid
+        strFlagC1 = CStr(strFormtype)
         SaveGeneralInfo()
     End Sub
 

@@ -5290,3 +5290,17 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
 -- The auditors of an imported AOC-4 filing (AuditorMaster.InsertFilingDetails): each linked to its auditor
 -- master row, with its SRN, opinion flag, willingness, difficulty, engagement partner and audit software.
 CREATE TABLE [AuditorFilingDetail] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [AuditorMasId] INT DEFAULT 0, [AuditorName] TEXT COLLATE NOCASE, [SRN] TEXT COLLATE NOCASE, [FlagAud] INT DEFAULT 0, [WillThisYear] TEXT COLLATE NOCASE, [DiffDesc] TEXT COLLATE NOCASE, [EngagementName] TEXT COLLATE NOCASE, [SoftwareName] TEXT COLLATE NOCASE, [FlagSoftware] TEXT COLLATE NOCASE, [FlagOpnEcn1] TEXT COLLATE NOCASE, [FlagOpnEcn2] TEXT COLLATE NOCASE, [DateOpnEcn1] INT DEFAULT 0);
+-- The AOC-4 XML layout that cls_Generatexml_FormAOC4.GenerateXml walks (table "data", by index1 then col_seq):
+-- col_seq 1 opens the element col_type, 2 closes it, 3 writes it with value_type 2: its col_value. FormAOC4
+-- holds one element for each item saved on the AOC-4 screen (tblGeneralInfo: its latest value), named by the
+-- item, in the order saved; XmlStructureMas_DALC.GetData_XmlStructure_FormAOC4 picks the year and form type.
+CREATE TABLE [XMLAOC4Layout] ([index1] INT DEFAULT 0, [col_seq] INT DEFAULT 0, [col_type] TEXT COLLATE NOCASE, [value_type] INT DEFAULT 0, [is_nill_element] INT DEFAULT 0, [col_value_attach] TEXT COLLATE NOCASE);
+INSERT INTO [XMLAOC4Layout] ([index1], [col_seq], [col_type], [value_type]) VALUES (0, 1, 'FormAOC4', 0), (1, 3, NULL, 2), (2147483647, 2, 'FormAOC4', 0);
+CREATE VIEW [XMLAOC4Data] AS
+  SELECT l.[index1], l.[col_seq], l.[col_type], l.[value_type], l.[is_nill_element], l.[col_value_attach], NULL AS [col_value], NULL AS [col_value_attach_unit], 0 AS [htmldecimals], 0 AS [xbrldecimals], NULL AS [Fyear], NULL AS [FlagC1]
+  FROM [XMLAOC4Layout] l WHERE l.[col_type] IS NOT NULL
+  UNION ALL
+  SELECT l.[index1] + g.[ID], l.[col_seq], g.[Elementname], l.[value_type], l.[is_nill_element], l.[col_value_attach],
+    REPLACE(REPLACE(REPLACE(IFNULL(g.[Data], ''), '&', '&amp;'), '<', '&lt;'), '>', '&gt;'), NULL, 0, 0, g.[Fyear], g.[FlagC1]
+  FROM [XMLAOC4Layout] l, [tblGeneralInfo] g WHERE l.[col_type] IS NULL AND IFNULL(g.[Elementname], '') <> ''
+    AND g.[ID] = (SELECT MAX(h.[ID]) FROM [tblGeneralInfo] h WHERE h.[Elementname] = g.[Elementname] AND h.[Fyear] = g.[Fyear] AND IFNULL(h.[FlagC1], '') = IFNULL(g.[FlagC1], ''));

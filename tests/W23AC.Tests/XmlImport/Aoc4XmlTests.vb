@@ -129,5 +129,45 @@ Namespace XmlImport
             Assert.Equal(0L, CLng(auditors.Rows(1)(3)))
             Assert.Equal(2, Rows("SELECT s.SRN FROM tblAuditorSRN s JOIN AuditorMaster a ON a.id = s.AuditorMasId").Rows.Count)
         End Sub
+        ' A control of the screen by its field name (its designer gives the controls no names).
+        Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
+            Return DirectCast(frm.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(frm), T)
+        End Function
+
+        <Fact>
+        Public Sub AOC4XmlHoldsTheValuesSavedOnItsScreen()
+            ' As its menu item (M9:324) opens it.
+            Dim frm As New frm_GenerateXmlNew
+            m_UnderTest.Add(frm)
+            frm.SendOption("Equity Capital")
+            frm.Show()
+            Pump()
+            Ctl(Of TextBox)(frm, "txtInfo14").Text = "Acme Auditors"
+            Ctl(Of TextBox)(frm, "txtInfo15").Text = "first"
+            Ctl(Of RadioButton)(frm, "rdoInfo29b").Checked = True
+            Ctl(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Ctl(Of TextBox)(frm, "txtInfo15").Text = "second"
+            Ctl(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Assert.Contains("Data saved successfully.", m_Messages)
+            Dim before = Directory.GetFiles(Application.StartupPath, "XmlData_*.xml")
+            Ctl(Of Button)(frm, "BtnGenerate").PerformClick()
+            Pump(500)
+            For Each f As Form In Application.OpenForms.OfType(Of frm_ViewSummary)().ToList()
+                f.Close()
+            Next
+            Dim made = Directory.GetFiles(Application.StartupPath, "XmlData_*.xml").Except(before).ToList()
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
+            Dim xml As String = File.ReadAllText(made(0))
+            File.Delete(made(0))
+            ' The latest value of each item saved for the year, under the item's name.
+            Dim root = Global.System.Xml.Linq.XDocument.Parse(xml).Root
+            Assert.Equal("FormAOC4", root.Name.LocalName)
+            Assert.Equal("Acme Auditors", root.Element("Info14").Value.Trim())
+            Assert.Equal("second", root.Element("Info15").Value.Trim())
+            Assert.Single(root.Elements("Info15"))
+            Assert.Equal("2", root.Element("Info29").Value.Trim())
+        End Sub
     End Class
 End Namespace
