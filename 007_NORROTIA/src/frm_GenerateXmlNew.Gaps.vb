@@ -124,13 +124,46 @@ Partial Class frm_GenerateXmlNew
         Public Shared Common_labelAudittag0_Text0 As Object
         Public Shared Common_LabelHead_Text As Object
     End Class
+    ' The AOC-4 sections of the designer (capital and members; financial year, balance sheet and AGM;
+    ' CAG comments; other particulars), each item saved under its label's name (the designer gives the
+    ' labels no Tag), in the same save as the general items.
+    Private Function Item(ByVal lbl As Label, ByVal name As String) As Label
+        lbl.Tag = name
+        Return lbl
+    End Function
     Private Sub SaveGeneralInfoSection2()
+        SaveElement(Item(lbl_frmAuthCapital, "frmAuthCapital"), txt_frmAuthCapital)
+        SaveElement(Item(lbl_frmNumOfMembers, "frmNumOfMembers"), txt_frmNumOfMembers)
     End Sub
     Private Sub SaveGeneralInfoSection3()
+        SaveElement(Item(lbl_finyearPeriodFRom, "finyearPeriodFRom"), dt_finyearPeriodFRom)
+        SaveElement(Item(lbl_finyearPeriodTo, "finyearPeriodTo"), dt_finyearPeriodTo)
+        SaveElement(Item(lbl_frmBalanceShtDate, "frmBalanceShtDate"), dt_frmBalanceShtDate)
+        SaveElement(Item(lbl_frmBalanceShtApprDate, "frmBalanceShtApprDate"), dt_frmBalanceShtApprDate)
+        SaveElement(Item(lbl_frmBoardOfDirsDate, "frmBoardOfDirsDate"), dt_frmBoardOfDirsDate)
+        SaveElement(Item(lbl_frmWhthrAGMHeld, "frmWhthrAGMHeld"), rb_frmWhthrAGMHeldYes, rb_frmWhthrAGMHeldNO)
+        SaveElement(Item(lbl_frmAGMDate, "frmAGMDate"), dt_frmAGMDate)
+        SaveElement(Item(lbl_frmDueDateAGM, "frmDueDateAGM"), dt_frmDueDateAGM)
+        SaveElement(Item(lbl_frmWhthrExtnsn, "frmWhthrExtnsn"), rb_frmWhthrExtnsnYes, rb_frmWhthrExtnsnNo)
+        SaveElement(Item(lbl_dueAGM_Grant_Extension, "dueAGM_Grant_Extension"), dt_dueAGM_Grant_Extension)
     End Sub
     Private Sub SaveGeneralInfoSection4()
+        SaveElement(Item(lbl_Whtr_CAG_Sec_619_3, "Whtr_CAG_Sec_619_3"), rb_Whtr_CAG_Sec_619_3_Yes, rb_Whtr_CAG_Sec_619_3_No)
+        ApplyElement(Item(lbl_CAG_Section619_4, "CAG_Section619_4"), rb_CAG_Section619_4Yes, rb_CAG_Section619_4No, rb_CAG_Section619_4NA)
+        SaveElement(Item(lbl_Whtr_CAG_Sec_619_5, "Whtr_CAG_Sec_619_5"), rb_Whtr_CAG_Sec_619_5_Yes, rb_Whtr_CAG_Sec_619_5_No)
+        SaveElement(Item(lbl_provide_Detail_Of_Cmnt, "provide_Detail_Of_Cmnt"), txt_provide_Detail_Of_Cmnt)
+        SaveElement(Item(lbl_Directorreply_CAG_of_India, "Directorreply_CAG_of_India"), txt_Directorreply_CAG_of_India)
     End Sub
     Private Sub SaveGeneralInfoSection5()
+        SaveElement(Item(lbl_Whthr_mandated_Cntrl_Govt_sec233B, "Whthr_mandated_Cntrl_Govt_sec233B"), rb_Whthr_mandated_Cntrl_Govt_sec233B_Yes, rb_Whthr_mandated_Cntrl_Govt_sec233B_No)
+        SaveElement(Item(lbl_Whthr_maintnance_sec_209_D, "Whthr_maintnance_sec_209_D"), rb_Whthr_maintnance_sec_209_D_Yes, rb_Whthr_maintnance_sec_209_D_No)
+        SaveElement(Item(lbl_Names_Prdct_actvty_Group, "Names_Prdct_actvty_Group"), txt_Names_Prdct_actvty_Group)
+        SaveElement(Item(lbl_Pre_reprting_perd_from, "Pre_reprting_perd_from"), dt_Pre_reprting_perd_from)
+        SaveElement(Item(lbl_Pre_reprting_perd_to, "Pre_reprting_perd_to"), dt_Pre_reprting_perd_to)
+        SaveElement(Item(lbl_IsAudtrReptQualfd, "IsAudtrReptQualfd"), rb_IsAudtrReptQualfd_Yes, rb_IsAudtrReptQualfd_NO)
+        SaveElement(Item(lbl_WhthrCmpnyOrderAppl, "WhthrCmpnyOrderAppl"), rb_WhthrCmpnyOrderAppl_Yes, rb_WhthrCmpnyOrderAppl_No)
+        SaveElement(Item(lbl_SRN_AOC, "SRN_AOC"), Txt_SrnAoc)
+        SaveElement(Item(lbl_Srn, "Srn_INC"), txt_Srn_INC)
     End Sub
     Private Section379 As Object
     Private Section380_14 As Object

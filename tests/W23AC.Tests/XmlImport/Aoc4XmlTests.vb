@@ -145,6 +145,7 @@ Namespace XmlImport
             Ctl(Of TextBox)(frm, "txtInfo14").Text = "Acme Auditors"
             Ctl(Of TextBox)(frm, "txtInfo15").Text = "first"
             Ctl(Of RadioButton)(frm, "rdoInfo29b").Checked = True
+            Ctl(Of TextBox)(frm, "txt_frmAuthCapital").Text = "500000"
             Ctl(Of Button)(frm, "btn_Save").PerformClick()
             Pump(500)
             Ctl(Of TextBox)(frm, "txtInfo15").Text = "second"
@@ -168,6 +169,7 @@ Namespace XmlImport
             Assert.Equal("second", root.Element("Info15").Value.Trim())
             Assert.Single(root.Elements("Info15"))
             Assert.Equal("2", root.Element("Info29").Value.Trim())
+            Assert.Equal("500000", root.Element("frmAuthCapital").Value.Trim())
         End Sub
     End Class
 End Namespace
