@@ -108,7 +108,7 @@ Partial Class ClsImportXMLFormAoc4
     ' The SRNs saved for the year as getSRN reads them (table AuditorSRN): each beside its auditor's
     ' name and display name from the auditor master.
     Friend Sub FunLoadMasterData()
-        Dim auditors As DataTable = New W23ACBLL.AuditorMaster().GetAuditordata(_LocalTmpCompId).Tables("AuditorMaster")
+        Dim auditors As DataTable = dsCodeList.Tables("AuditorMaster")
         Dim srns As DataTable = New W23ACBLL.GeneralInfo_BLL().GetSigninSRN(liFinYear, _LocalTmpCompId).Tables("tblAuditorSRN")
         Dim t As New DataTable("AuditorSRN")
         t.Columns.Add("AuditorName") : t.Columns.Add("ProfessionFormalName") : t.Columns.Add("SRN")
@@ -124,12 +124,13 @@ Partial Class ClsImportXMLFormAoc4
     End Sub
     ''' <summary>
     ''' The second pass of runSecondAOCTwoCombined reads its AuditorMaster table to turn each
-    ''' auditor name into the id stored as AuditorMasId; read when asked, so it holds the auditors
-    ''' the first pass has just written.
+    ''' auditor name into the id stored as AuditorMasId: the auditor data (FunGetAuditorData), read
+    ''' when asked, so it holds the auditors the first pass has just written.
     ''' </summary>
     Private ReadOnly Property dsCodeList As DataSet
         Get
-            Return New W23ACBLL.AuditorMaster().GetAuditordata(_LocalTmpCompId)
+            FunGetAuditorData()
+            Return dsAuditor
         End Get
     End Property
     Friend Sub funOtherinfo()
