@@ -19,6 +19,7 @@ Partial Public Class frm_GenerateXmlNew
         ngs = A.j.re(443564) <> 0
         ' Both fields already hold their read values when ngt runs.
         ngt()
+        PlaceItems()
     End Sub
 #End Region
 #Region "Dispose"

@@ -56,7 +56,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' decides whether the save succeeded. The order of the calls below is the order in which items
     ''' are added.
     ''' </summary>
-    Private Sub SaveGeneralInfo() Handles rdoInfo39a.CheckedChanged
+    Private Sub SaveGeneralInfo()
         frmWait = New frm_wait
         frmWait.Show()
         ' Lets the wait window paint before the long run of helper calls blocks the UI thread.
@@ -180,7 +180,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' Adds the company items to the same business object. It also runs when rdoInfo43 changes, and
     ''' it depends on objGeneralInfoBLL already being set.
     ''' </summary>
-    Private Sub SaveCompanyInfo() Handles rdoInfo43.CheckedChanged
+    Private Sub SaveCompanyInfo()
         SaveElement(lblCompany01, txtCompany01)
         SaveElement(lblCompany02, txtCompany02)
         SaveElement(lblCompany03, txtCompany03)

@@ -1,5 +1,5 @@
 ' Members that the pieces of frm_GenerateXmlNew use and no piece declares, written from their callers.
-' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+' Controls the code reads but the designer lacks are created with the form (As New); PlaceItems places the items' ones.
 Partial Class frm_GenerateXmlNew
     ' The signing positions' texts, as their names read.
     Private Const Affixing_Company_Seal_Manually As String = "Affixing Company Seal Manually"
@@ -39,7 +39,10 @@ Partial Class frm_GenerateXmlNew
     End Sub
     Private Sub FillFinPeriodsPrev()
     End Sub
+    ' The items saved for the year and form type come back into their controls.
     Private Sub FillFormdetails()
+        FormDataSet = New W23ACBLL.GeneralInfo_BLL().GetData(frmid, Srch.Cin, CStr(strFormtype))
+        LoadSavedData()
     End Sub
     Private Sub FillFormdetailsPrev()
     End Sub
@@ -96,7 +99,25 @@ Partial Class frm_GenerateXmlNew
     End Sub
     Private Sub LoadNewData()
     End Sub
+    ' Each saved item (oldest first, so the latest stays) into the inputs of the label whose Tag is
+    ' its name, as its save wrote it: a choice's number picks its radio, a date is yyyyMMdd.
     Private Sub LoadSavedData()
+        If FormDataSet Is Nothing OrElse FormDataSet.Tables("tblGeneralInfo") Is Nothing Then Exit Sub
+        Dim rows = ItemRows().ToDictionary(Function(r) CStr(r(0).Tag), StringComparer.OrdinalIgnoreCase)
+        For Each saved As DataRow In FormDataSet.Tables("tblGeneralInfo").Select("", "ID")
+            Dim row As Control() = Nothing
+            If Not rows.TryGetValue(CStr(CheckNullValue(saved("Elementname"), "")), row) Then Continue For
+            Dim data As String = CStr(CheckNullValue(saved("Data"), ""))
+            For i As Integer = 1 To row.Length - 1
+                If TypeOf row(i) Is RadioButton Then
+                    DirectCast(row(i), RadioButton).Checked = (i = Val(data))
+                ElseIf TypeOf row(i) Is DateTimePicker Then
+                    If Val(data) > 0 Then DirectCast(row(i), DateTimePicker).Value = WebControlCS.UtilHelper.NumberToDate(data)
+                Else
+                    row(i).Text = data
+                End If
+            Next
+        Next
     End Sub
     Friend NotInheritable Class M_SysEntity
         Public Shared MsgBoxPromtMessage As Object
@@ -131,6 +152,80 @@ Partial Class frm_GenerateXmlNew
         lbl.Tag = name
         Return lbl
     End Function
+    ' The screen's items as rows: the label (its Tag the item's name) and the inputs its save reads;
+    ' the general and company items by their fields' names, then the sections above.
+    Private Function ItemRows() As List(Of Control())
+        Dim rows As New List(Of Control())
+        Dim names = Enumerable.Range(1, 45).Select(Function(i) "Info" & i.ToString("00")).Concat(
+            Enumerable.Range(1, 15).Select(Function(i) "Company" & i.ToString("00"))).Concat({"Country", "Province"})
+        For Each n As String In names
+            Dim lbl As Control = FormControl("lbl" & n)
+            If lbl Is Nothing Then Continue For
+            If lbl.Tag Is Nothing Then lbl.Tag = n
+            rows.Add({lbl}.Concat(From p In {"ctl", "txt", "cbo", "rdo"}, x In {"", "a", "b", "c"}
+                                 Let c = FormControl(p & n & x) Where c IsNot Nothing Select c).ToArray())
+        Next
+        rows.AddRange({
+            Row(Item(lbl_frmAuthCapital, "frmAuthCapital"), txt_frmAuthCapital),
+            Row(Item(lbl_frmNumOfMembers, "frmNumOfMembers"), txt_frmNumOfMembers),
+            Row(Item(lbl_finyearPeriodFRom, "finyearPeriodFRom"), dt_finyearPeriodFRom),
+            Row(Item(lbl_finyearPeriodTo, "finyearPeriodTo"), dt_finyearPeriodTo),
+            Row(Item(lbl_frmBalanceShtDate, "frmBalanceShtDate"), dt_frmBalanceShtDate),
+            Row(Item(lbl_frmBalanceShtApprDate, "frmBalanceShtApprDate"), dt_frmBalanceShtApprDate),
+            Row(Item(lbl_frmBoardOfDirsDate, "frmBoardOfDirsDate"), dt_frmBoardOfDirsDate),
+            Row(Item(lbl_frmWhthrAGMHeld, "frmWhthrAGMHeld"), rb_frmWhthrAGMHeldYes, rb_frmWhthrAGMHeldNO),
+            Row(Item(lbl_frmAGMDate, "frmAGMDate"), dt_frmAGMDate),
+            Row(Item(lbl_frmDueDateAGM, "frmDueDateAGM"), dt_frmDueDateAGM),
+            Row(Item(lbl_frmWhthrExtnsn, "frmWhthrExtnsn"), rb_frmWhthrExtnsnYes, rb_frmWhthrExtnsnNo),
+            Row(Item(lbl_dueAGM_Grant_Extension, "dueAGM_Grant_Extension"), dt_dueAGM_Grant_Extension),
+            Row(Item(lbl_Whtr_CAG_Sec_619_3, "Whtr_CAG_Sec_619_3"), rb_Whtr_CAG_Sec_619_3_Yes, rb_Whtr_CAG_Sec_619_3_No),
+            Row(Item(lbl_CAG_Section619_4, "CAG_Section619_4"), rb_CAG_Section619_4Yes, rb_CAG_Section619_4No, rb_CAG_Section619_4NA),
+            Row(Item(lbl_Whtr_CAG_Sec_619_5, "Whtr_CAG_Sec_619_5"), rb_Whtr_CAG_Sec_619_5_Yes, rb_Whtr_CAG_Sec_619_5_No),
+            Row(Item(lbl_provide_Detail_Of_Cmnt, "provide_Detail_Of_Cmnt"), txt_provide_Detail_Of_Cmnt),
+            Row(Item(lbl_Directorreply_CAG_of_India, "Directorreply_CAG_of_India"), txt_Directorreply_CAG_of_India),
+            Row(Item(lbl_Whthr_mandated_Cntrl_Govt_sec233B, "Whthr_mandated_Cntrl_Govt_sec233B"), rb_Whthr_mandated_Cntrl_Govt_sec233B_Yes, rb_Whthr_mandated_Cntrl_Govt_sec233B_No),
+            Row(Item(lbl_Whthr_maintnance_sec_209_D, "Whthr_maintnance_sec_209_D"), rb_Whthr_maintnance_sec_209_D_Yes, rb_Whthr_maintnance_sec_209_D_No),
+            Row(Item(lbl_Names_Prdct_actvty_Group, "Names_Prdct_actvty_Group"), txt_Names_Prdct_actvty_Group),
+            Row(Item(lbl_Pre_reprting_perd_from, "Pre_reprting_perd_from"), dt_Pre_reprting_perd_from),
+            Row(Item(lbl_Pre_reprting_perd_to, "Pre_reprting_perd_to"), dt_Pre_reprting_perd_to),
+            Row(Item(lbl_IsAudtrReptQualfd, "IsAudtrReptQualfd"), rb_IsAudtrReptQualfd_Yes, rb_IsAudtrReptQualfd_NO),
+            Row(Item(lbl_WhthrCmpnyOrderAppl, "WhthrCmpnyOrderAppl"), rb_WhthrCmpnyOrderAppl_Yes, rb_WhthrCmpnyOrderAppl_No),
+            Row(Item(lbl_SRN_AOC, "SRN_AOC"), Txt_SrnAoc),
+            Row(Item(lbl_Srn, "Srn_INC"), txt_Srn_INC)})
+        Return rows
+    End Function
+    Private Function Row(ByVal ParamArray controls() As Control) As Control()
+        Return controls
+    End Function
+    Private Function FormControl(ByVal name As String) As Control
+        Dim p = Me.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+        Return If(p Is Nothing, Nothing, TryCast(p.GetValue(Me), Control))
+    End Function
+    ' The items placed a row each on a scrolling page over the designer's unplaced controls (each
+    ' label captioned with its item's name, a row's radios one choice), Save and Generate above it.
+    Private Sub PlaceItems()
+        Dim names = Me.GetType().GetProperties(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly).
+            Where(Function(p) GetType(Control).IsAssignableFrom(p.PropertyType) AndAlso p.GetIndexParameters().Length = 0).
+            Select(Function(p) New With {.c = TryCast(p.GetValue(Me), Control), .n = p.Name}).Where(Function(x) x.c IsNot Nothing).
+            GroupBy(Function(x) x.c).ToDictionary(Function(g) g.Key, Function(g) g.First().n)
+        Dim bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        Controls.Add(bar) : bar.BringToFront() : Controls.Add(page) : page.BringToFront()
+        btn_Save.Text = "Save" : btn_Save.SetBounds(10, 8, 100, 26) : bar.Controls.Add(btn_Save)
+        BtnGenerate.Text = "Generate XML" : BtnGenerate.SetBounds(120, 8, 120, 26) : bar.Controls.Add(BtnGenerate)
+        Dim y As Integer = 8
+        For Each row As Control() In ItemRows()
+            row(0).Name = names(row(0)) : row(0).Text = CStr(row(0).Tag) : row(0).SetBounds(10, y + 3, 260, 20)
+            Dim inputs As New Panel With {.Bounds = New Rectangle(280, y, 700, 26)}
+            Dim x As Integer = 0
+            For Each c As Control In row.Skip(1)
+                c.Name = names(c)
+                If TypeOf c Is RadioButton Then c.Text = c.Name
+                c.SetBounds(x, 0, If(TypeOf c Is RadioButton, 230, 320), 24) : inputs.Controls.Add(c) : x += c.Width + 5
+            Next
+            page.Controls.Add(row(0)) : page.Controls.Add(inputs) : y += 30
+        Next
+    End Sub
     Private Sub SaveGeneralInfoSection2()
         SaveElement(Item(lbl_frmAuthCapital, "frmAuthCapital"), txt_frmAuthCapital)
         SaveElement(Item(lbl_frmNumOfMembers, "frmNumOfMembers"), txt_frmNumOfMembers)

@@ -170,6 +170,16 @@ Namespace XmlImport
             Assert.Single(root.Elements("Info15"))
             Assert.Equal("2", root.Element("Info29").Value.Trim())
             Assert.Equal("500000", root.Element("frmAuthCapital").Value.Trim())
+            ' Opened again for the year, the screen shows the values saved last.
+            frm.Close()
+            Dim again As New frm_GenerateXmlNew
+            m_UnderTest.Add(again)
+            again.SendOption("Equity Capital")
+            again.Show()
+            Pump()
+            Assert.Equal("second", Ctl(Of TextBox)(again, "txtInfo15").Text)
+            Assert.True(Ctl(Of RadioButton)(again, "rdoInfo29b").Checked)
+            Assert.Equal("500000", Ctl(Of TextBox)(again, "txt_frmAuthCapital").Text)
         End Sub
     End Class
 End Namespace
