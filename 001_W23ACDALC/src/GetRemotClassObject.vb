@@ -724,6 +724,12 @@ Public Class GetRemotClassObject
     End Function
 #End Region
 
+    ''' <summary>The AOC-4 XML layout with the values saved for the year and form type.</summary>
+    Public Function GetData_XmlStructure_FormAOC4(ByVal Fyear As Integer, ByVal FormType As String) As DataSet
+        Dim obj As New XmlStructureMas_DALC
+        GetData_XmlStructure_FormAOC4 = obj.GetData_XmlStructure_FormAOC4(Fyear, FormType)
+        obj.Dispose()
+    End Function
 #Region "GetData_XmlStructure_Form23ACA"
     ''' <summary>
     ''' Year-specific 23ACA structure. Its 23AC neighbour below takes no year.
@@ -1068,6 +1074,12 @@ Public Class GetRemotClassObject
     Public Function Auditorlist_Insert(ByVal alist_AuditMaster As ArrayList, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim obj As New AuditorMaster(CompId)
         Auditorlist_Insert = obj.Insert(alist_AuditMaster, webexception)
+        obj.Dispose()
+    End Function
+    ''' <summary>The auditors of an imported AOC-4 filing (AuditorMaster.InsertFilingDetails).</summary>
+    Public Function Auditorlist_InsertFilingDetails(ByVal rows As ArrayList, ByVal CompId As Integer) As Boolean
+        Dim obj As New AuditorMaster(CompId)
+        Auditorlist_InsertFilingDetails = obj.InsertFilingDetails(rows)
         obj.Dispose()
     End Function
 #End Region
