@@ -2,6 +2,8 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class MdiMain
+    ' The INC-1 filing opened from its chooser (frm_Form1A_NewOrUpdate).
+    Friend frmForms1A As frm_Form1A
     Friend Const AuditorCompAddress As String = ""
     Friend bln_IsCombo As Boolean
     Friend bln_IsNetWork As Boolean

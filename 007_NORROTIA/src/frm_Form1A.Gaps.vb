@@ -18,7 +18,43 @@ Partial Class frm_Form1A
     End Sub
     Friend Const actcambiarioalper As String = ""
     Friend ActivVha As Object
+    ' Shows the saved filing: its header comes back into the controls the save reads, it keeps its
+    ' form type, and it becomes the record the next save updates.
     Friend Sub Afficher_Form1A_NonBloquant(ByVal arg1 As Object)
+        Dim id As Integer = CInt(Val(arg1))
+        If id <= 0 Then Exit Sub
+        Dim ds As DataSet = New W23ACBLL.Form1A_BLL().GetDataMain(ws_Company_Change_Code)
+        If ds.Tables("tblForm1A") Is Nothing Then Exit Sub
+        Dim rows() As DataRow = ds.Tables("tblForm1A").Select("ID = " & id)
+        If rows.Length = 0 Then Exit Sub
+        FormType = fn_IsNull(rows(0)("FrmType"))
+        txtField17A.Text = fn_IsNull(rows(0)("DataInput1"))
+        txtField33.Text = fn_IsNull(rows(0)("DataInput2"))
+        Dim d As Date = WebControlCS.UtilHelper.NumberToDate(fn_IsNull(rows(0)("DataInput3")))
+        dtpField01.Checked = (d <> Date.MinValue)
+        If dtpField01.Checked Then dtpField01.Value = d
+        fn_Update_Saved_ID(id)
+        ' Its detail rows were saved in the order FillForm1AData stages the fields: each field gets
+        ' back its row's ID as its Tag (so the next save updates that row) and its text or tick.
+        Dim fields() As Control = {dtpField01, rdoField02Yes, inpField03, drpChargeInMCA_Activeinall, rdoGSMExemption_Notified,
+            cmbField06, cmbField07, cmbField08, inpField09, txtField10, txtField11, rdoField12, rdoField13, rdoField14, rdoField15,
+            rdoField16A, txtField17A, txtField17B, txtField17C, txtField18A, txtField18B, txtField18C, txtField19A, txtField19B,
+            txtField19C, txtField20A, txtField20B, txtField20C, txtField21A, txtField21B, txtField21C, txtField22A, txtField22B,
+            txtField22C, rdoField23, cmbField24, rdoField25, rdoField26, rdoField27Yes, txtField28, txtField29, txtField30,
+            txtField31, txtField32, txtField33, rdoField34, rdoField35, rdoField36, rdoField37, rdoField38, rdoField39, rdoField40,
+            cmbField41, inpField42}
+        Dim details As DataTable = New W23ACBLL.Form1A_BLL().GetData_Form1A(ws_Company_Change_Code, FormType, id).Tables("Form1A")
+        If details Is Nothing Then Exit Sub
+        Dim saved() As DataRow = details.Select("", "ID")
+        For i As Integer = 0 To Math.Min(fields.Length, saved.Length) - 1
+            fields(i).Tag = saved(i)("ID")
+            Dim value As String = fn_IsNull(saved(i)("DataInput"))
+            If TypeOf fields(i) Is TextBox Then
+                fields(i).Text = value
+            ElseIf TypeOf fields(i) Is RadioButton Then
+                CType(fields(i), RadioButton).Checked = (value = "1" OrElse value = "YES")
+            End If
+        Next
     End Sub
     Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

@@ -2,7 +2,12 @@
 ' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class frm_Form1A_NewOrUpdate
-    Friend MDI_FormList As Object
+    ' The main window the chosen filing opens in.
+    Friend ReadOnly Property MDI_FormList As MdiMain
+        Get
+            Return formCollection.MDImain
+        End Get
+    End Property
     ' What this list passes to Form1A_BLL.GetData as the company: the company worked on.
     Private ReadOnly Property CurrentUserName As Integer
         Get

@@ -46,22 +46,22 @@ Public Class frm_Form1A_NewOrUpdate
         lvw_Form1A_2_Data.Items.Clear()
         m_classForm1AData = New W23ACBLL.Form1A_BLL
         m_Data = m_classForm1AData.GetData(CurrentUserName, m_frmType)
-        If m_Data.Tables("Form1A") IsNot Nothing Then
-            If m_Data.Tables("Form1A").Rows.Count > 0 Then
+        If m_Data.Tables("tblForm1A") IsNot Nothing Then
+            If m_Data.Tables("tblForm1A").Rows.Count > 0 Then
                 Dim i As System.Data.DataRow
                 Dim newItem As ListViewItem
-                For Each i In m_Data.Tables("Form1A").Rows
+                For Each i In m_Data.Tables("tblForm1A").Rows
                     ' Val keeps only a leading number, so "12abc" shows as 12 and non-numeric text
                     ' shows as 0.
-                    newItem = lvw_Form1A_2_Data.Items.Add(CStr(Val(i("InitialDate"))))
-                    newItem.SubItems.Add(CStr(Val(i("Address"))))
+                    newItem = lvw_Form1A_2_Data.Items.Add(CStr(Val(i("DataInput3"))))
+                    newItem.SubItems.Add(CStr(Val(i("DataInput2"))))
                     ' The date is shown only when CheckStatu returns a positive value, otherwise
                     ' the cell is blank; IIf evaluates both branches, so the date conversion runs
                     ' for every row.
-                    newItem.SubItems.Add(IIf(CheckStatu(i("tr_status")) > 0, UtilHelper.DateToString(UtilHelper.CheckDate(i("tr_date"))), ""))
+                    newItem.SubItems.Add(IIf(CheckStatu(i("FlagN4")) > 0, UtilHelper.DateToString(UtilHelper.CheckDate(i("DataInput3"))), ""))
                     ' This is the id column, with width 0 in the designer; the edit and delete
                     ' paths read the id back from it by index 3.
-                    newItem.SubItems.Add(CStr(Val(i("Initial_Date_Id"))))
+                    newItem.SubItems.Add(CStr(Val(i("ID"))))
 
                 Next
 

@@ -55,7 +55,8 @@ Partial Public Class uc_MdiMain
         Friend Const [fld_PeroidtoperiodR] As String = ""
         Friend Const [tbl_FB_CompanyMaster1] As String = ""
         Friend Const [TBL_FB_CompanyMaster3] As String = ""
-        Friend Const [tbl_FB_Form1A_Director] As String = ""
+        ' The table Form1A_BLL.GetDataMain returns (the saved INC-1 filings).
+        Friend Const [tbl_FB_Form1A_Director] As String = "tblForm1A"
     End Class
     Private NotInheritable Class General
         Friend Const [Financial_Year] As String = ""

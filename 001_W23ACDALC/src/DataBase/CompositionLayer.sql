@@ -4576,7 +4576,7 @@ CREATE TABLE [tblForm1A] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [DelFlag] DOUBLE DEFAULT 0,
-  [FlagN4] INT DEFAULT 0
+  [FlagN4] INT
 );
 
 CREATE TABLE [tblForm23] (
