@@ -569,8 +569,8 @@ Partial Public Class MdiMain
         If checkmand() Then
             Dim bllFormADT1 As New Form1A_BLL
             Dim ds_CompList As Data.DataSet = bllFormADT1.GetDataMain(GetassType)
-            If Not ds_CompList.Tables("ADT1") Is Nothing Then
-                If ds_CompList.Tables("ADT1").Rows.Count > 0 Then
+            If Not ds_CompList.Tables("tblForm1A") Is Nothing Then
+                If ds_CompList.Tables("tblForm1A").Rows.Count > 0 Then
                     Dim instance As New frm_Form1A_NewOrUpdate
                     instance.Sendoption("EDIT")
                     Me.Cursor = Cursors.Default

@@ -112,7 +112,9 @@ Partial Class frm_Form1A
     Friend NotInheritable Class env
         Public Const aCommand As String = ""
     End Class
+    ' After a save the fields carry the IDs of the rows just written, so the next save updates them.
     Friend Sub fn_After_Save()
+        Afficher_Form1A_NonBloquant(ri_Inserted_ID)
     End Sub
     Friend Function fn_IsNull(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

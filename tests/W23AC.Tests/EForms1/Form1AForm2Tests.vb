@@ -26,6 +26,12 @@ Namespace EForms1
             Pump()
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Dim details = Query("SELECT * FROM Form1A").Rows.Count
+            ' Saved again on the same screen: the filing is updated.
+            Field(Of TextBox)(frm, "txtField33").Text = "Thane"
+            Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = False
+            Pump()
+            Assert.Equal("Thane", Query("SELECT * FROM tblForm1A").Rows(0)("DataInput2"))
+            Assert.Equal(details, Query("SELECT * FROM Form1A").Rows.Count)
             frm.Close()
             Pump()
 
@@ -41,7 +47,7 @@ Namespace EForms1
             Dim again = Opened(Of frm_Form1A)()
             Assert.NotSame(frm, again)
             Assert.Equal("Acme Private Limited", Field(Of TextBox)(again, "txtField17A").Text)
-            Assert.Equal("Mumbai", Field(Of TextBox)(again, "txtField33").Text)
+            Assert.Equal("Thane", Field(Of TextBox)(again, "txtField33").Text)
             Assert.Equal(New Date(2020, 4, 1), Field(Of DateTimePicker)(again, "dtpField01").Value.Date)
 
             ' A second save updates the filing rather than adding one, and it stays in the list.
@@ -55,7 +61,7 @@ Namespace EForms1
             Dim rows = Query("SELECT * FROM Form1A").Rows.Cast(Of DataRow)()
             Assert.Equal(details, rows.Count)
             Assert.Contains(rows, Function(r) r("DataInput").ToString = "Pune")
-            Assert.DoesNotContain(rows, Function(r) r("DataInput").ToString = "Mumbai")
+            Assert.DoesNotContain(rows, Function(r) r("DataInput").ToString = "Thane")
             again.Close()
             Pump()
             CompanyMasterClick()
