@@ -9,7 +9,7 @@ Namespace XmlImport
     ''' The XML generation and import jobs, each started as its launcher starts it, on a temp
     ''' database holding one saved company and a chosen year. Needs a display (Xvfb).
     ''' </summary>
-    Public Class XmlJobsTests
+    Partial Public Class XmlJobsTests
         Implements IDisposable
 
         Private ReadOnly m_Folder As String
