@@ -218,9 +218,9 @@ Partial Public Class frm_SharePaymentDetail
 
         If Me.dgvNextPayment.CurrentCell.ColumnIndex = NextPayment_dgvtxtAmountPay.Index Then
             If IsNumeric(e.KeyChar.ToString()) Or e.KeyChar = ControlChars.Back Or e.KeyChar = "," Or e.KeyChar = "0.0" Then
-                e.Handled = True
-            Else
                 e.Handled = False
+            Else
+                e.Handled = True
             End If
         End If
 
@@ -252,6 +252,7 @@ Partial Public Class frm_SharePaymentDetail
 
                         oAltS_NextPayment_BLL.DataAltS_NextPayment.AuthcapialMasterId = oAltS_NextPayment.AuthcapialMasterId
                         oAltS_NextPayment_BLL.DataAltS_NextPayment.ShareAllotmentId = oAltS_NextPayment.ShareAllotmentId
+                        oAltS_NextPayment_BLL.DataAltS_NextPayment.Id = oAltS_NextPayment.Id
                     End If
 
                     If rdoAltNP_PayDate.Checked Then
@@ -378,6 +379,7 @@ Partial Public Class frm_SharePaymentDetail
                         oAltS_NextPayment = New AltS_NextPayment
                         oAltS_NextPayment.AuthcapialMasterId = Me.oAuthcapidMasterId
                         oAltS_NextPayment.ShareAllotmentId = CType(oRow1(S_ApproveCapital.ShareAllotmentId), Long)
+                        oAltS_NextPayment.Id = GetNextPaymentId(oAltS_NextPayment.ShareAllotmentId)
 
 
                         ' The difference is the remaining payable minus the approved total. For

@@ -11,7 +11,7 @@ Partial Class frm_SharePaymentDetail
         End Get
     End Property
     Friend Ahh_ResolutionDate As Object
-    Friend Const ALTERNATIVE_LIST_CateTypeId As String = ""
+    Friend Const ALTERNATIVE_LIST_CateTypeId As String = "ShareAllotmentId"
     Friend bln_Update_Mode As Boolean
     Friend Sub CalculateTotalAmount()
     End Sub
@@ -100,7 +100,23 @@ Partial Class frm_SharePaymentDetail
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
+    ' The next-payment grid's columns and headings, set once: a row per allotment, ticked to pay.
     Friend Sub dgv_SetHeadding()
+        If dgvNextPayment.Columns.Count > 0 Then Return
+        dgvNextPayment.AllowUserToAddRows = False
+        NextPayment_dgvcbCheck.HeaderText = "Pay"
+        NextPayment_dgvtxtAllotmentLot.HeaderText = "Allottee"
+        NextPayment_dgvtxtNum_Approved.HeaderText = "Amount paid"
+        NextPayment_dgvtxtNum_Schedule.HeaderText = "Schedule"
+        NextPayment_dgvtxtNum_Payable.HeaderText = "Amount payable"
+        NextPayment_dgvtxtAmountShare1.HeaderText = "Share 1"
+        NextPayment_dgvtxtAmountShare2.HeaderText = "Share 2"
+        NextPayment_dgvtxtAmountShare3.HeaderText = "Share 3"
+        NextPayment_dgvtxtSumAmountPayable.HeaderText = "Total payable"
+        NextPayment_dgvtxtAmountPaid.HeaderText = "Paid"
+        NextPayment_dgvtxtAmountReadyPay.HeaderText = "Due"
+        NextPayment_dgvtxtAmountPay.HeaderText = "Amount to pay"
+        dgvNextPayment.Columns.AddRange(NextPayment_dgvcbCheck, NextPayment_dgvtxtAllotmentLot, NextPayment_dgvtxtNum_Approved, NextPayment_dgvtxtNum_Schedule, NextPayment_dgvtxtNum_Payable, NextPayment_dgvtxtAmountShare1, NextPayment_dgvtxtAmountShare2, NextPayment_dgvtxtAmountShare3, NextPayment_dgvtxtSumAmountPayable, NextPayment_dgvtxtAmountPaid, NextPayment_dgvtxtAmountReadyPay, NextPayment_dgvtxtAmountPay)
     End Sub
     Friend dicTrustAmount As New Dictionary(Of Integer, Object)
     Friend Sub DisableLabel()
@@ -108,12 +124,33 @@ Partial Class frm_SharePaymentDetail
     Friend Sub DisableTextBox()
     End Sub
     Friend DrUpperBound As Object
-    Friend gCheckFalse As Object
-    Friend gCheckTrue As Object
+    Friend gCheckFalse As Object = False
+    Friend gCheckTrue As Object = True
     Friend Sub Get_Trust_Data(ByVal arg1 As Object)
     End Sub
+    ' The payments saved against the allotment (AltS_NextPayment), summed.
     Friend Function GetAmountPaidByShareId(ByVal arg1 As Object) As Object
-        Return Nothing
+        Dim paid As Double = 0
+        For Each r As DataRow In SavedPayments(arg1)
+            paid += Val(ConvertNull(r("NextPayment_PayAmt"), 0))
+        Next
+        Return paid
+    End Function
+    ' The payments saved against an allotment (the saved next-payment rows read on load).
+    Private Function SavedPayments(ByVal allotmentId As Object) As DataRow()
+        If _dsNextPayment Is Nothing OrElse _dsNextPayment.Tables("AltS_NextPayment") Is Nothing Then Return New DataRow() {}
+        Return _dsNextPayment.Tables("AltS_NextPayment").Select("ShareAllotmentId=" & CLng(Val(allotmentId)))
+    End Function
+    ' The allotment's saved payment, which saving the row again updates (0: none yet).
+    Friend Function GetNextPaymentId(ByVal allotmentId As Object) As Long
+        Dim rows As DataRow() = SavedPayments(allotmentId)
+        Return If(rows.Length > 0, CLng(rows(rows.Length - 1)("Id")), 0)
+    End Function
+    ' The allotment row of the allotment list (AuthCapLst) with the given allotment id, or Nothing.
+    Private Function AllotmentRow(ByVal allotmentId As Object) As DataRow
+        If oDataAlternative Is Nothing OrElse oDataAlternative.Tables(TABLE_LIST_OF_ALTERNATIVE) Is Nothing Then Return Nothing
+        Dim rows As DataRow() = oDataAlternative.Tables(TABLE_LIST_OF_ALTERNATIVE).Select("ShareAllotmentId=" & CLng(Val(allotmentId)))
+        Return If(rows.Length > 0, rows(0), Nothing)
     End Function
     Friend Function GetAmountPaybyEdocumentType(ByVal arg1 As Object, ByVal arg2 As Object) As Object
         Return Nothing
@@ -130,19 +167,27 @@ Partial Class frm_SharePaymentDetail
     Friend Function GetAmountPaybyShareId_Intrest(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
+    ' What is still payable on the allotment (arg2): its amount payable less the payments saved.
     Friend Function GetAmountRemainPayAmt(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+        Return GetSumTotalDueAmountByNextPaymentNoAndShareId(arg1, arg2) - GetAmountPaidByShareId(arg2)
     End Function
     Friend Sub GetDelRecord()
     End Sub
+    ' A grid row per allotment: its key is the allotment id.
     Friend Function GetKeyTextByCate(ByVal arg1 As Object) As Object
-        Return Nothing
+        Return CStr(arg1)
     End Function
+    ' The allotment's row caption: its holder's name (the applicants read on load).
     Friend Function GetLotsNameForAllotment_Item(ByVal arg1 As Object) As Object
-        Return Nothing
+        Dim allot As DataRow = AllotmentRow(arg1)
+        If allot Is Nothing OrElse _dsApplicant Is Nothing OrElse _dsApplicant.Tables("ApplicantMaster") Is Nothing Then Return CStr(arg1)
+        Dim holder As DataRow() = _dsApplicant.Tables("ApplicantMaster").Select("Id=" & CLng(Val(ConvertNull(allot("ApplicantMasterId"), 0))))
+        Return If(holder.Length > 0, CStr(ConvertNull(holder(0)("FirstApplicantName"), "")), CStr(arg1))
     End Function
+    ' The allotment's (arg2) amount payable.
     Friend Function GetSumTotalDueAmountByNextPaymentNoAndShareId(ByVal arg1 As Object, ByVal arg2 As Object) As Object
-        Return Nothing
+        Dim allot As DataRow = AllotmentRow(arg2)
+        Return If(allot Is Nothing, 0.0, Val(ConvertNull(allot("SAltd_Amt_Pable"), 0)))
     End Function
     ' Every BLL call passes GlobalSchemaName where the company id goes: the company worked on.
     Friend ReadOnly Property GlobalSchemaName As Integer
@@ -161,7 +206,15 @@ Partial Class frm_SharePaymentDetail
     End Sub
     Friend Sub Load_PaymentDetail(ByVal arg1 As Object)
     End Sub
+    ' The company's allotments (the data layer's allotment list), their holders and the payments
+    ' saved against them, listed in the next-payment grid.
     Friend Sub Load_TrustHolderData()
+        _fillShareGrid(0)
+        oDataAlternative = _dsAllotment
+        __generateApplicantMas_Bll()
+        __generateAltS_NextPayment_Bll()
+        dgvNextPayment.Rows.Clear()
+        UpdateLoadNextPayment_Category()
     End Sub
     Friend Sub Load_TrustHolderPaidRecieptData()
     End Sub
@@ -171,8 +224,8 @@ Partial Class frm_SharePaymentDetail
         ' Hidden-value text lookup: plain stand-in, gives "" for every id.
         Return ""
     End Function
-    Friend Const New_Fixed_TotalDueAmount As String = ""
-    Friend New_Pay_Total As Object
+    Friend Const New_Fixed_TotalDueAmount As String = "SAltd_Amt_Pable"
+    Friend New_Pay_Total As Object = "SAltd_Amt_Paid"
     Friend WithEvents NextPayment_dgvcbCheck As New DataGridViewCheckBoxColumn
     Friend WithEvents NextPayment_dgvtxtAllotmentLot As New DataGridViewTextBoxColumn
     Friend WithEvents NextPayment_dgvtxtAmountPaid As New DataGridViewTextBoxColumn
@@ -187,8 +240,8 @@ Partial Class frm_SharePaymentDetail
     Friend WithEvents NextPayment_dgvtxtSumAmountPayable As New DataGridViewTextBoxColumn
     Friend Sub OptTransactionMode()
     End Sub
-    Friend PAY_AllotmentId As Object
-    Friend Const PAY_AuthcapialMasterId As String = ""
+    Friend PAY_AllotmentId As Object = "ShareAllotmentId"
+    Friend Const PAY_AuthcapialMasterId As String = "AuthcapialMasterId"
     Friend Function PayModeVSaccVoucherId(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
@@ -197,7 +250,7 @@ Partial Class frm_SharePaymentDetail
     Friend Sub ResetAmountLabels()
     End Sub
     Friend NotInheritable Class S_ApproveCapital
-        Public Const ShareAllotmentId As String = ""
+        Public Const ShareAllotmentId As String = "ShareAllotmentId"
     End Class
     ' Fills the payment BLL InsertPayment saves from the ticked rows of the next-payment grid
     ' (UpdateEventSaveAS_NextPayment copies them into oAltS_NextPayment_BLL).
@@ -226,7 +279,7 @@ Partial Class frm_SharePaymentDetail
             Return gCompanyID
         End Get
     End Property
-    Friend Const TABLE_LIST_OF_ALTERNATIVE As String = "LIST_OF_ALTERNATIVE"
+    Friend Const TABLE_LIST_OF_ALTERNATIVE As String = "SharecaptlList_ShareAllotment"
     Friend Const TBLRCPT3 As String = ""
     Friend TBLRCPT3_amount As Object
     Friend Const TBLRCPT3_category As String = ""
