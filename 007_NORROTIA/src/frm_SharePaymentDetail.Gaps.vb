@@ -100,6 +100,18 @@ Partial Class frm_SharePaymentDetail
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
         Return value
     End Function
+    ' The next-payment grid sits at the foot of the screen under a bar with the pay date and the
+    ' payment's Save (btnOk); run once the designer's controls are made.
+    Private Sub PlacePayment()
+        Dim strip As New Panel With {.Dock = DockStyle.Bottom, .Height = 240}
+        Dim bar As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
+        bar.Controls.AddRange({New Label With {.Text = "Pay date", .AutoSize = True, .Margin = New Padding(3, 8, 3, 0)}, rdoAltNP_PayDate, btnOk})
+        dgvNextPayment.Dock = DockStyle.Fill
+        strip.Controls.Add(dgvNextPayment)
+        strip.Controls.Add(bar)
+        Controls.Add(strip)
+        strip.SendToBack()
+    End Sub
     ' The next-payment grid's columns and headings, set once: a row per allotment, ticked to pay.
     Friend Sub dgv_SetHeadding()
         If dgvNextPayment.Columns.Count > 0 Then Return
@@ -117,15 +129,6 @@ Partial Class frm_SharePaymentDetail
         NextPayment_dgvtxtAmountReadyPay.HeaderText = "Due"
         NextPayment_dgvtxtAmountPay.HeaderText = "Amount to pay"
         dgvNextPayment.Columns.AddRange(NextPayment_dgvcbCheck, NextPayment_dgvtxtAllotmentLot, NextPayment_dgvtxtNum_Approved, NextPayment_dgvtxtNum_Schedule, NextPayment_dgvtxtNum_Payable, NextPayment_dgvtxtAmountShare1, NextPayment_dgvtxtAmountShare2, NextPayment_dgvtxtAmountShare3, NextPayment_dgvtxtSumAmountPayable, NextPayment_dgvtxtAmountPaid, NextPayment_dgvtxtAmountReadyPay, NextPayment_dgvtxtAmountPay)
-        ' The grid sits at the foot of the screen under a bar with the pay date and the payment's Save (btnOk).
-        Dim strip As New Panel With {.Dock = DockStyle.Bottom, .Height = 240}
-        Dim bar As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
-        bar.Controls.AddRange({New Label With {.Text = "Pay date", .AutoSize = True, .Margin = New Padding(3, 8, 3, 0)}, rdoAltNP_PayDate, btnOk})
-        dgvNextPayment.Dock = DockStyle.Fill
-        strip.Controls.Add(dgvNextPayment)
-        strip.Controls.Add(bar)
-        Controls.Add(strip)
-        strip.SendToBack()
     End Sub
     Friend dicTrustAmount As New Dictionary(Of Integer, Object)
     Friend Sub DisableLabel()

@@ -151,6 +151,7 @@ Partial Public Class frm_SharePaymentDetail
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        PlacePayment()
     End Sub
 
     'Form overrides dispose to clean up the component list.
