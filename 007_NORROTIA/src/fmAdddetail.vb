@@ -324,8 +324,8 @@ Public Class fmAdddetail
     ''' </summary>
     Private Sub _setformthisdata(ByVal e As Integer, ByVal e1 As Integer)
         If _ds_formdata IsNot Nothing Then
-            If _ds_formdata.Tables("tblTrnvsharetShd") IsNot Nothing Then
-                Dim _dr() As DataRow = _ds_formdata.Tables("tblTrnvsharetShd").Select("Category=" & e & " and  xChbxId=" & e1)
+            If _ds_formdata.Tables("groupId") IsNot Nothing Then
+                Dim _dr() As DataRow = _ds_formdata.Tables("groupId").Select("Category=" & e & " and  xChbxId=" & e1)
                 If _dr.Length > 0 Then
 
                     Me.Txt_consi.Text = DecryptData(_dr(0)("Namegard"), "String")

@@ -5446,3 +5446,12 @@ CREATE VIEW [XMLAOC4Data] AS
     REPLACE(REPLACE(REPLACE(IFNULL(g.[Data], ''), '&', '&amp;'), '<', '&lt;'), '>', '&gt;'), NULL, 0, 0, g.[Fyear], g.[FlagC1]
   FROM [XMLAOC4Layout] l, [tblGeneralInfo] g WHERE l.[col_type] IS NULL AND IFNULL(g.[Elementname], '') <> ''
     AND g.[ID] = (SELECT MAX(h.[ID]) FROM [tblGeneralInfo] h WHERE h.[Elementname] = g.[Elementname] AND h.[Fyear] = g.[Fyear] AND IFNULL(h.[FlagC1], '') = IFNULL(g.[FlagC1], ''));
+-- h39
+-- Add detail (fmAdddetail): its saved rows are read as tblPGroupMaster (group code 1023) by the share
+-- class (Category, also GroupId, which its delete goes by) and the holder's folio (xChbxId), the rows
+-- its save keeps in Trns_AdditionalDetails.
+DROP TABLE [tblPGroupMaster];
+CREATE VIEW [tblPGroupMaster] AS SELECT *, 1023 AS [groupcode], [catId] AS [GroupId], [catId] AS [Category], [MemberId] AS [xChbxId] FROM [Trns_AdditionalDetails];
+CREATE TRIGGER [tblPGroupMaster_Delete] INSTEAD OF DELETE ON [tblPGroupMaster] BEGIN
+  DELETE FROM [Trns_AdditionalDetails] WHERE [Id] = OLD.[Id];
+END;

@@ -71,5 +71,39 @@ Namespace Registers
             saved = Rows("SELECT * FROM AltS_NextPayment")
             Assert.Equal(450.0, CDbl(saved.Rows.Cast(Of DataRow).Single()("NextPayment_PayAmt")))
         End Sub
+        ''' <summary>The add-detail screen with its class list loaded, the class picked and the holder list read.</summary>
+        Private Function AddDetailFor(ByVal holder As String) As fmAdddetail
+            Dim frm = Open(New fmAdddetail)
+            frm.Show()
+            Dim classes = Member(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            For i As Integer = 1 To 40
+                Pump()
+                If classes.Items.Count > 1 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            classes.SelectedIndex = 1
+            Dim holders = Member(Of WebCombo)(frm, "Cmb_CtNm")
+            holders.SelectedIndex = holders.Items.IndexOf(holder)
+            Return frm
+        End Function
+
+        <Fact>
+        Public Sub AddDetailListsTheClassesFolioHoldersSavesAndReopensTheRowForUpdate()
+            SaveAllotment()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, Delflag) VALUES (1, 1, 'F001', 0)", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = AddDetailFor("S Menon")
+            Member(Of WebTextBox)(frm, "Txt_consi").Text = "K Menon"
+            Member(Of WebTextBox)(frm, "Txt_noshrrek").Text = "25"
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({"1", "K Menon", "25"}, Rows("SELECT catId, Namegard, Noshrake FROM Trns_AdditionalDetails").Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(x) CStr(x)).ToArray())
+
+            frm = AddDetailFor("S Menon")
+            Assert.Equal("K Menon", Member(Of WebTextBox)(frm, "Txt_consi").Text)
+            Member(Of WebTextBox)(frm, "Txt_consi").Text = "L Menon"
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal("L Menon", CStr(Rows("SELECT Namegard FROM Trns_AdditionalDetails").Rows.Cast(Of DataRow).Single()(0)))
+        End Sub
     End Class
 End Namespace
