@@ -176,6 +176,8 @@ Partial Public Class frm_SharePaymentDetail
                 FrmWaits.Close()
                 Application.DoEvents()
                 Dim tsq = MessageBox.Show(MsgText(245025), ABdefaultcaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' The grid lists the payment just saved, so saving the row again updates it.
+                Load_TrustHolderData()
 
             Else
                 FrmWaits.Close()

@@ -56,11 +56,13 @@ Namespace Registers
             Assert.Equal("S Menon", CStr(row.Cells(1).Value))
             row.Cells(0).Value = True
             row.Cells(11).Value = "400"
-            Member(Of Button)(row.DataGridView.FindForm(), "btnOk").PerformClick()
+            Dim grid = row.DataGridView
+            Member(Of Button)(grid.FindForm(), "btnOk").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM AltS_NextPayment")
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal({1.0, 400.0}, {CDbl(saved.Rows(0)("ShareAllotmentId")), CDbl(saved.Rows(0)("NextPayment_PayAmt"))})
+            Assert.Equal(400.0, CDbl(grid.Rows(0).Cells(2).Value))
 
             row = PaymentRow()
             Assert.Equal({400.0, 600.0}, {CDbl(row.Cells(2).Value), CDbl(row.Cells(8).Value)})
