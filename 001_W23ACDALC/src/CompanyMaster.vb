@@ -650,6 +650,12 @@ Public Class CompanyMaster
         Try
             If objConnect.Open Then
                 sCmd = New OleDbCommand()
+                ' The Form 23AC XML layout for the year and the company (cls_Generatexml_Form23AC).
+                sCmd.Parameters.Add(New OleDbParameter("Fyear", Fyear))
+                alist_Tables.Add("select * from [Form23ACLayout] where [Glcm_Year] is null or [Glcm_Year] = ? order by [Seq], [Field_Name]")
+                alist_TableNames.Add("Form23ACLayout")
+                alist_Tables.Add("select * from [comaster]")
+                alist_TableNames.Add("Form23ACCompany")
                 'Product Registration
                 If Fyear >= FORMAT23AC_FYEAR Then
                     ' The bare RegValid column acts as the last condition, so in Access only rows

@@ -190,7 +190,21 @@ Public Class XMLData_DALC
             If _objOleDbConClass.Open() Then
 
                 objOleDbCommand = New OleDbCommand
-
+                ' The figures and sections saved for the year (and the year before), under the names the 23AC XML reads.
+                objOleDbCommand.Parameters.Add(New OleDbParameter("FYear", FYear))
+                objOleDbCommand.Parameters.Add(New OleDbParameter("PrevYear", FYear - 1))
+                _SelectColNames.Add("select * from [Form23ACBalanceSheet] where [Glcm_Year] = ?")
+                _FilterColNames.Add("Form23ACBalanceSheet")
+                _SelectColNames.Add("select * from [Form23ACFixAssets] where [Glcm_Year] = ?")
+                _FilterColNames.Add("Form23ACFixAssets")
+                For Each section As String In {"Form23ACAuditStatus", "Form23ACDirectors", "Form23ACGeneral", "Form23ACDetail"}
+                    _SelectColNames.Add("select * from [" & section & "]")
+                    _FilterColNames.Add(section)
+                Next
+                _SelectColNames.Add("select * from [Form23ACBalanceSheet] where [Glcm_Year] = ? or [Glcm_Year] = ?")
+                _FilterColNames.Add("Form23ACFinancials")
+                _SelectColNames.Add("select * from [Form23ACBalanceSheet] where [Glcm_Year] = ? and [FrmType] = 'ProfitLoss'")
+                _FilterColNames.Add("Form23ACIncomeDetail")
 
                 _intFirst = _SelectColNames.Add("select * from [tblComp]  ")
                 _intFirst = _FilterColNames.Add("CompID")

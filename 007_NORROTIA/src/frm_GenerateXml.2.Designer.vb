@@ -792,6 +792,9 @@ Partial Class frm_GenerateXml
         Me.rdo_have_srn_no = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.rdo_have_srn_no)
         Me.btn_generate = New System.Windows.Forms.Button()
+        Me.btn_generate.Name = "btn_generate"
+        Me.btn_generate.Text = "Generate"
+        Me.btn_generate.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Controls.Add(Me.btn_generate)
         Me.dgv_Quotes = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.dgv_Quotes)

@@ -34,6 +34,9 @@ Partial Public Class frm_GenerateXml
         UtilityMod.TopMDI(Me)
         fyear = FinYear()
         FormTyp = Frmtype
+        ' The XML is made for the year chosen, for the company the launcher checked (CheckfirmDetails).
+        AccountingPeriodId = fyear
+        ETlist = True
         FillForm()
     End Sub
     ''' <summary>

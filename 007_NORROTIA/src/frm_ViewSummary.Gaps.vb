@@ -25,7 +25,8 @@ Partial Class frm_ViewSummary
     End Class
     Private Varformname As Object
     Private frm_CWPAS_Name As Object
-    Private frm_CWP_Name As Object
+    ' The comparison a summary row opens (frm_CurrPreTaxComparison), as frm_Validationsumlist opens it.
+    Private frm_CWP_Name As String = "Standalone"
     Private frm_Sch_Name As Object
     Private Function getleafValue(ByVal p1 As Object, ByVal p2 As Object) As Object
         Return Nothing

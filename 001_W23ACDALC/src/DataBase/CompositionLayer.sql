@@ -5446,3 +5446,26 @@ CREATE VIEW [XMLAOC4Data] AS
     REPLACE(REPLACE(REPLACE(IFNULL(g.[Data], ''), '&', '&amp;'), '<', '&lt;'), '>', '&gt;'), NULL, 0, 0, g.[Fyear], g.[FlagC1]
   FROM [XMLAOC4Layout] l, [tblGeneralInfo] g WHERE l.[col_type] IS NULL AND IFNULL(g.[Elementname], '') <> ''
     AND g.[ID] = (SELECT MAX(h.[ID]) FROM [tblGeneralInfo] h WHERE h.[Elementname] = g.[Elementname] AND h.[Fyear] = g.[Fyear] AND IFNULL(h.[FlagC1], '') = IFNULL(g.[FlagC1], ''));
+-- h40
+-- Form 23AC XML (cls_Generatexml_Form23AC): the company's figures saved for a year, one row per element (the
+-- balance sheet and profit and loss imports' FinancialTag rows, the saved financial parameters): Glcm_CD and
+-- Cc_Glcm the element, Glcm_Year the year, CUValue the amount, Descr its account name, FrmType its source.
+CREATE VIEW [Form23ACBalanceSheet] AS
+  SELECT [ElementName] AS [Glcm_CD], [ElementName] AS [Cc_Glcm], [FYear] AS [Glcm_Year], [Amount] AS [CUValue], [AccountName] AS [Descr], [FrmType] AS [FrmType], 0 AS [FromLastPandL]
+    FROM [FinancialTag] WHERE IFNULL([ElementName], '') <> ''
+  UNION ALL SELECT [TagName], [TagName], [Fyear], [Amount], [TagName], 'FinancialParameters', 0 FROM [Financial_Parameters] WHERE [FlagN1] = 1 AND IFNULL([Delflag], 0) = 0 AND IFNULL([TagName], '') <> '';
+-- The layout it walks in order (read as Form23ACLayout for the year): GLTP_CD 1 opens the element Field_Name,
+-- 2 closes it, 3 writes it with ValueType 2: the amount (ValType 1) saved for the year under KeyName in the
+-- table TableName. One element for each figure saved for the year, inside Form23AC.
+CREATE VIEW [Form23ACLayout] AS
+  SELECT 0 AS [Seq], NULL AS [Glcm_Year], 'Form23AC' AS [Field_Name], 1 AS [GLTP_CD], 0 AS [IsAttribute], NULL AS [Attribute], 0 AS [ValueType], NULL AS [TableName], NULL AS [KeyName], 0 AS [ValType], 0 AS [ColIndex]
+  UNION ALL SELECT DISTINCT 1, [Glcm_Year], [Cc_Glcm], 3, 0, NULL, 2, 'Form23ACBalanceSheet', [Cc_Glcm], 1, 0 FROM [Form23ACBalanceSheet]
+  UNION ALL SELECT 2, NULL, 'Form23AC', 2, 0, NULL, 0, NULL, NULL, 0, 0;
+-- The sections its check reads: fixed assets (the year's fixed asset figures), audit status (the auditors
+-- saved), directors (the directors saved), general details (1 when details of subsidiary companies are saved,
+-- else 2) and those details (the subsidiary companies saved).
+CREATE VIEW [Form23ACFixAssets] AS SELECT * FROM [Form23ACBalanceSheet] WHERE [Cc_Glcm] LIKE '%FixedAssets%' OR [Cc_Glcm] LIKE '%PropertyPlantAndEquipment%' OR [Cc_Glcm] LIKE '%TangibleAssets%';
+CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [auditor_name] AS [Descr], [membership_num] AS [MembershipNo] FROM [AuditorMaster];
+CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMas];
+CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
+CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];
