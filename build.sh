@@ -10,7 +10,15 @@ results=$(mktemp -d)
 status=0
 for dll in tests/*/bin/Release/net48/*.Tests.dll; do
   name=$(basename "$dll" .dll)
-  (cd "$(dirname "$dll")" && xvfb-run -a mono "$runner" "$(basename "$dll")" -noshadow -parallel none -xml "$results/$name.xml") || status=1
+  # Mono now and then aborts in libgdiplus (a double free deleting a font) before any result is written;
+  # a runner that ends without its results is run once more.
+  for try in 1 2; do
+    rc=0
+    (cd "$(dirname "$dll")" && MONO_DEBUG=no-gdb-backtrace xvfb-run -a timeout -k 30 1800 mono "$runner" "$(basename "$dll")" -noshadow -parallel none -xml "$results/$name.xml") || rc=$?
+    [ -s "$results/$name.xml" ] && break
+    echo "$name: the test runner ended without results (exit $rc)"
+  done
+  [ "$rc" -eq 0 ] || status=1
 done
 python3 - "$results" <<'PY'
 import glob, sys, xml.etree.ElementTree as ET
