@@ -1544,6 +1544,17 @@ Partial Class Frm_Transdetails
         Me.txtDiffentnofrm.Location = New System.Drawing.Point(580, 460)
         Me.txtDiffentnofrm.Size = New System.Drawing.Size(200, 20)
         Me.txtDiffentnofrm.TabIndex = 105
+        'the share class, mode of transfer and distinctive number from; the buttons below them
+        Me.Controls.Add(New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(440, 490), .Size = New System.Drawing.Size(150, 21), .Text = "Share class"})
+        Me.cmbDistnoTrans.Location = New System.Drawing.Point(580, 490)
+        Me.cmbDistnoTrans.Size = New System.Drawing.Size(200, 21)
+        Me.Controls.Add(New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(440, 520), .Size = New System.Drawing.Size(150, 21), .Text = "Mode of transfer"})
+        Me.txttransMode.Location = New System.Drawing.Point(580, 520)
+        Me.txttransMode.Size = New System.Drawing.Size(200, 20)
+        Me.Controls.Add(New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(440, 550), .Size = New System.Drawing.Size(150, 21), .Text = "Distinctive no. from"})
+        Me.cmbDistmentoTransform.Location = New System.Drawing.Point(580, 550)
+        Me.cmbDistmentoTransform.Size = New System.Drawing.Size(200, 21)
+        Me.btnSave.Top = 590 : Me.btnClose.Top = 590 : Me.ClientSize = New System.Drawing.Size(900, 620)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -11,18 +11,29 @@ Partial Class Frm_Transdetails
     End Sub
     ''' <summary>The holders (the company's ledger folios by their holder's name: the folio's id, its applicant's id) in
     ''' the transferor list cmbAppNo, and the applicants (id twice) in the transferee list cmbtransfreename, as the save
-    ''' reads them; both show the names getappid gives, so a reopened transfer picks its entries.</summary>
+    ''' reads them; both show the names getappid gives, so a reopened transfer picks its entries. The share classes
+    ''' (after "---Select---", id 0) in cmbDistnoTrans and cmbtransfreecate, and the folios' distinctive numbers
+    ''' from in cmbDistmentoTransform, which the save reads back as a number.</summary>
     Friend Sub cmb_load_checkpdetails()
-        Dim q As New Dictionary(Of String, String) From {{"f", "SELECT f.Id, f.FolioNo, f.ApplicantMasterId, p.FirstApplicantName FROM ShareLedgerFolio f LEFT JOIN ApplicantMaster p ON p.Id = f.ApplicantMasterId WHERE f.Delflag = 0"}, {"a", "SELECT Id, FirstApplicantName FROM ApplicantMaster WHERE IFNULL(DelFlag, 0) = 0"}}
+        Dim q As New Dictionary(Of String, String) From {{"f", "SELECT f.Id, f.FolioNo, f.ApplicantMasterId, f.DistinctiveNoFrom, p.FirstApplicantName FROM ShareLedgerFolio f LEFT JOIN ApplicantMaster p ON p.Id = f.ApplicantMasterId WHERE f.Delflag = 0"}, {"a", "SELECT Id, FirstApplicantName FROM ApplicantMaster WHERE IFNULL(DelFlag, 0) = 0"}}
         Dim ds As DataSet = New W23ACDALC.BaseDALC(lngcmpcd).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
-        For Each c As WebControl.WebCombo In {cmbAppNo, cmbtransfreename}
+        For Each c As WebControl.WebCombo In {cmbAppNo, cmbtransfreename, cmbDistnoTrans, cmbtransfreecate, cmbDistmentoTransform}
             c.Items.Clear() : c.ItemData.Clear() : c.ItemData1.Clear()
+        Next
+        For Each c As WebControl.WebCombo In {cmbDistnoTrans, cmbtransfreecate}
+            c.Items.Add("---Select---") : c.ItemData.Add(0)
+            If ds_FrmTObid IsNot Nothing AndAlso ds_FrmTObid.Tables("WEBTB_Issued_Capital_Master") IsNot Nothing Then
+                For Each r As DataRow In ds_FrmTObid.Tables("WEBTB_Issued_Capital_Master").Rows
+                    c.Items.Add(CStr(NullToValue(r("txt_captial_master"), ""))) : c.ItemData.Add(r("Id"))
+                Next
+            End If
         Next
         If ds Is Nothing OrElse ds.Tables("f") Is Nothing OrElse ds.Tables("a") Is Nothing Then Exit Sub
         For Each r As DataRow In ds.Tables("f").Rows
             cmbAppNo.Items.Add(CStr(NullToValue(r("FirstApplicantName"), "")))
             cmbAppNo.ItemData.Add(r("Id"))
             cmbAppNo.ItemData1.Add(NullToValue(r("ApplicantMasterId"), 0))
+            If IsNumeric(r("DistinctiveNoFrom")) Then cmbDistmentoTransform.Items.Add(CStr(r("DistinctiveNoFrom")))
         Next
         For Each r As DataRow In ds.Tables("a").Rows
             cmbtransfreename.Items.Add(CStr(NullToValue(r("FirstApplicantName"), "")))
@@ -49,12 +60,14 @@ Partial Class Frm_Transdetails
         Public Const DtofTransfrm As String = "dateofTans"
         Public Const IncId As String = "Id = "
         Public Const MemberType As String = "Memtype"
-        Public Const ModeCode1 As String = ""
-        Public Const ModeCode2 As String = ""
-        Public Const ModeCode3 As String = ""
+        ' The modes of transfer: the code the save writes to modeTrans for the name typed, and back; nothing
+        ' stored (NullDefault) shows no mode.
+        Public Const ModeCode1 As String = NullDefault
+        Public Const ModeCode2 As String = "1"
+        Public Const ModeCode3 As String = "2"
         Public Const ModeName1 As String = ""
-        Public Const ModeName2 As String = ""
-        Public Const ModeName3 As String = ""
+        Public Const ModeName2 As String = "Transfer"
+        Public Const ModeName3 As String = "Transmission"
         Public Const Modeoftransfr As String = "TansfreeMode"
         Public Const Noofsharehled As String = "TransShareheld"
         Public Const Noofshre As String = "TansfreeNoshreprchage"
@@ -80,8 +93,10 @@ Partial Class Frm_Transdetails
     Friend Function get_desc(ByVal arg1 As Object) As String
         Return ""
     End Function
+    ''' <summary>The name of the share class whose id is given, as the share-class lists show it.</summary>
     Friend Function getAllotid(ByVal arg1 As Object) As String
-        Return ""
+        Dim i As Integer = cmbDistnoTrans.FindItemData(arg1)
+        Return If(i < 0, "", CStr(cmbDistnoTrans.Items(i)))
     End Function
     ''' <summary>The name of the applicant whose id is given, as the holder and transferee lists show it.</summary>
     Friend Function getappid(ByVal arg1 As Object) As String

@@ -39,7 +39,8 @@ Namespace Registers
             Dim ex = BrasatiaException.BrasatiaException.getNewObject()
             For Each q As String In {"INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('S Menon', 0)",
                              "INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('R Iyer', 0)",
-                             "INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, Delflag) VALUES (1, 1, 'F-1', 0)"}
+                             "INSERT INTO AuthCapitalMaster (shrclassname) VALUES ('Equity')",
+                             "INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, DistinctiveNoFrom, Delflag) VALUES (1, 1, 'F-1', '101', 0)"}
                 Assert.True(New W23ACDALC.BaseDALC(1).Delete(q, ex))
             Next
             Dim parent As New Form With {.IsMdiContainer = True}
@@ -55,6 +56,9 @@ Namespace Registers
             Member(Of WebTextBox)(frm, "txtNOsharetransfrm").Text = "10"
             Member(Of WebCombo)(frm, "cmbtransfreename").SelectedIndex = 1
             Member(Of WebTextBox)(frm, "txtDiffentnofrm").Text = "110"
+            Member(Of WebCombo)(frm, "cmbDistnoTrans").SelectedIndex = 1
+            Member(Of WebTextBox)(frm, "txttransMode").Text = "Transmission"
+            Member(Of WebCombo)(frm, "cmbDistmentoTransform").SelectedIndex = 0
             Member(Of Button)(frm, "btnSave").PerformClick()
 
             ' Update on the listed transfer opens the details screen with the transfer's saved values.
@@ -66,17 +70,17 @@ Namespace Registers
             UnderTest.Add(opened)
             m_Closer.Start()
             Loaded(opened)
-            Assert.Equal({"S Menon", "R Iyer", "10", "110"}, {"cmbAppNo", "cmbtransfreename", "txtNOsharetransfrm", "txtDiffentnofrm"}.Select(Function(n) Member(Of Control)(opened, n).Text).ToArray())
+            Assert.Equal({"S Menon", "R Iyer", "10", "110", "Equity", "Transmission", "101"}, {"cmbAppNo", "cmbtransfreename", "txtNOsharetransfrm", "txtDiffentnofrm", "cmbDistnoTrans", "txttransMode", "cmbDistmentoTransform"}.Select(Function(n) Member(Of Control)(opened, n).Text).ToArray())
             Assert.Equal(#5/4/2026#, Member(Of DateTimePicker)(opened, "dtptransDate").Value.Date)
             Assert.True(Member(Of Control)(opened, "txtDiffentnofrm").Left > 0)
 
             ' An edit saved again updates that transfer, and the list shows the change.
             Member(Of WebTextBox)(opened, "txtDiffentnofrm").Text = "120"
             Member(Of Button)(opened, "btnSave").PerformClick()
-            Dim saved = Rows("SELECT disnoTransTo, TrasNoshre, ApplicationMasterIdTo FROM TransofShare")
-            Assert.Equal({120.0, 10.0, 2.0}, saved.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CDbl(v)).ToArray())
+            Dim saved = Rows("SELECT disnoTransTo, TrasNoshre, ApplicationMasterIdTo, TranscateId, modeTrans, disnoTransfrm FROM TransofShare")
+            Assert.Equal({120.0, 10.0, 2.0, 1.0, 2.0, 101.0}, saved.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CDbl(v)).ToArray())
             Dim row = Field(Of ListView)(ListOfTransferor(), "listShareApplicationMaster").Items.Cast(Of ListViewItem).Single()
-            Assert.Equal({"R Iyer", "120"}, {row.SubItems(2).Text, row.SubItems(4).Text})
+            Assert.Equal({"Equity", "R Iyer", "101", "120"}, {row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(4).Text})
         End Sub
     End Class
 End Namespace
