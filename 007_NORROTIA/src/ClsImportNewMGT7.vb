@@ -679,8 +679,8 @@ Public Class ClsImportNewMGT7
         If dtCompany IsNot Nothing Then
             For Each tbl As DataTable In dtCompany.Tables
                 Dim rowcin() As DataRow
-                If tbl.TableName <> "" Then
-                    rowcin = tbl.Select("" & Replace(cin, "'", "''") & "'")
+                If tbl.TableName <> "comaster" Then
+                    rowcin = tbl.Select("tnm_CompanyCIN='" & Replace(cin, "'", "''") & "'")
                     If rowcin.Length > 0 Then
                         Id = CInt(tbl.TableName)
                         Exit For
@@ -882,8 +882,8 @@ Public Class ClsImportNewMGT7
 
                     Dim stateId As Integer = 0
                     Dim countryId As Integer = 0
-                    stateId = UtilHelper.St_val(UtilHelper.Safe(cindata.State))
-                    countryId = UtilHelper.Cat_val(UtilHelper.Safe(cindata.Country))
+                    stateId = StateCountry.GetStateCode(UtilHelper.Safe(cindata.State))
+                    countryId = StateCountry.GetCountryCode(UtilHelper.Safe(cindata.Country))
                     ' Country id 91 keeps the looked-up state id. Any other country stores the
                     ' fixed state id 35 and keeps the state text in StateDetail instead.
                     If countryId = 91 Then
@@ -1264,7 +1264,7 @@ Public Class ClsImportNewMGT7
                     If Htabledid.Contains(dinPan) Then
                         objFormMgtAdditional.DataKmp.Fyear = getYear
                         objFormMgtAdditional.DataKmp.DirId = GetDirectorIdm(dinPan)
-                        objFormMgtAdditional.DataKmp.FlagC1 = UtilHelper.Safe(xmlnode("").InnerText).Trim
+                        objFormMgtAdditional.DataKmp.FlagC1 = UtilHelper.Safe(xmlnode("Designation").InnerText).Trim
                         objFormMgtAdditional.AddDataFormKMP()
                         If xmlnode("") IsNot Nothing Then
                             If UtilHelper.Safe(xmlnode("").InnerText).Trim.Length > 0 Then
@@ -1518,7 +1518,7 @@ Public Class ClsImportNewMGT7
         If DtDirdetails IsNot Nothing Then
             If DtDirdetails.Tables("DirectorList") IsNot Nothing Then
                 For Each rowdir As DataRow In DtDirdetails.Tables("DirectorList").Rows
-                    If UtilHelper.FullName(CStr(UtilHelper.NullToValue(rowdir(""), "")), CStr(UtilHelper.NullToValue(rowdir(""), "")), CStr(UtilHelper.NullToValue(rowdir(""), ""))).Trim.ToLower = StrName.Trim.ToLower Then
+                    If UtilHelper.FullName(CStr(UtilHelper.NullToValue(rowdir("FName"), "")), CStr(UtilHelper.NullToValue(rowdir("MName"), "")), CStr(UtilHelper.NullToValue(rowdir("LName"), ""))).Trim.ToLower = StrName.Trim.ToLower Then
                         sno = UtilHelper.NullToValue(rowdir("DirectorId"), "")
                         Exit For
                     End If
@@ -1574,7 +1574,7 @@ Public Class ClsImportNewMGT7
                                 ObjDirectorMaster = New W23ACBLL.DirectorMaster
                                 _ret = True
                                 strName = Remove_Title(UtilHelper.Safe(xmlnode("IndicFullName").InnerText).Trim)
-                                strDesignation = Get_Designation(UtilHelper.Safe(xmlnode("").InnerText))
+                                strDesignation = Get_Designation(UtilHelper.Safe(xmlnode("Designation").InnerText))
                                 ' Htabledid is filled before address.Add runs. A repeated name
                                 ' under a new PAN makes address.Add throw, so that person is
                                 ' caught and left out of the insert, yet stays listed in
@@ -1605,7 +1605,7 @@ Public Class ClsImportNewMGT7
                                     ObjDirectorMaster = New W23ACBLL.DirectorMaster
                                     _ret = True
                                     strName = UtilHelper.Safe(xmlnode1("IndicFullName").InnerText).Trim
-                                    strDesignation = Get_Designation(UtilHelper.Safe(xmlnode1("").InnerText))
+                                    strDesignation = Get_Designation(UtilHelper.Safe(xmlnode1("Designation").InnerText))
                                     Htabledid.Add(dinPan, strName)
                                     Directordetail(dinPan, strName, strDesignation)
                                 End If

@@ -5478,3 +5478,6 @@ CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [audito
 CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMas];
 CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
 CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];
+-- h44
+-- The directors as the MGT-7 import (ClsImportNewMGT7) finds them again by PAN and by name.
+CREATE VIEW [DirectorList] AS SELECT ID AS DirectorId, PAN AS PANNO, FName, MName, LName FROM DirectorMast;

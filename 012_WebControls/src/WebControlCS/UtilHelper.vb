@@ -300,14 +300,6 @@ Namespace WebControlCS
             Return String.Join(" ", parts)
         End Function
 
-        Public Shared Function St_val(ByVal value As Object) As String
-            Return Safe(value).Trim()
-        End Function
-
-        Public Shared Function Cat_val(ByVal value As Object) As String
-            Return Safe(value).Trim()
-        End Function
-
         Public Shared Function Getstate(ByVal value As Object) As String
             Return Safe(value).Trim()
         End Function

@@ -1,0 +1,29 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports NORROTIA
+Imports Xunit
+
+Namespace XmlImport
+    ' The import jobs: MGT-7 (M9:843), the multi-file import (M9:889) and Form 23AC's many files (M6:578).
+    Partial Public Class XmlJobsTests
+
+        <Fact>
+        Public Sub MGT7ImportMakesTheCompanyAndItsDirectors()
+            StartMcaHost()
+            Dim objImport As New ClsImportMultiXMLFormAoc4
+            GetType(ClsImportMultiXMLFormAoc4).GetField("tempSourceFolder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(objImport, Path.Combine(m_Folder, "aoc_4.xml"))
+            m_PickFile = Fixture("MGT7.xml")
+            objImport.ImportSingle_MGT7_Aoc4()
+            Pump(300)
+            Dim company = Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'")
+            Assert.True(company.Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Contains("Successfully imported", m_Messages)
+            ' The filing's directors, and each one's KMP row under its designation, for the filing's year.
+            Dim kmp = Rows("SELECT d.FName, d.LName, k.FlagC1 FROM tbl_detailsKMP k JOIN DirectorMast d ON d.ID = k.DirId ORDER BY k.Id")
+            Assert.Equal(2, kmp.Rows.Count)
+            Assert.Equal("Shah", kmp.Rows(0)(1))
+            Assert.Equal("Managing Director", kmp.Rows(1)(2))
+            Assert.Equal("U72200MH2009PTC191234", Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'DF_CIN'").Rows(0)(0))
+        End Sub
+    End Class
+End Namespace
