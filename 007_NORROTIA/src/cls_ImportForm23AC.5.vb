@@ -13,7 +13,7 @@ Partial Public Class cls_ImportForm23AC
     ''' Path each archive is unzipped into. It is deleted before every unzip and then loaded as XML
     ''' into zvp.
     ''' </summary>
-    Private zvo As String
+    Private zvo As String = Application.StartupPath & "\Temp_art62.xml"
     Private zvp As Xml.XmlDocument
     ''' <summary>
     ''' Holds the first ART62_DATI element of zvp as a document of its own, rebuilt for every file.
@@ -442,8 +442,8 @@ Partial Public Class cls_ImportForm23AC
     End Sub
 
     ''' <summary>
-    ''' Returns the text after the last backslash, so "C:\in\a.zip" gives "a.zip". With no
-    ''' backslash, LastIndexOf gives -1 and the whole string comes back. Any exception, such as a
+    ''' Returns the text after the last backslash (or slash), so "C:\in\a.zip" gives "a.zip". With
+    ''' neither, LastIndexOfAny gives -1 and the whole string comes back. Any exception, such as a
     ''' Nothing path, is caught, and "" is returned.
     ''' </summary>
     Private Function FileNameFromPath(ByVal pathFile As String) As String
@@ -452,7 +452,7 @@ Partial Public Class cls_ImportForm23AC
 
         Try
 
-            Dim intPosLastBS As Integer = pathFile.LastIndexOf("\")
+            Dim intPosLastBS As Integer = pathFile.LastIndexOfAny("\/".ToCharArray())
 
             retFileName = pathFile.Substring(intPosLastBS + 1)
 

@@ -2,13 +2,20 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class cls_ImportForm23AC
-    Public Function abds(ByVal arg1 As Object) As Object
-        Return Nothing
+    ' The many-files import (ImportDataFromMultipleFiles) reads each file's ART62_DATI part (zvq): a
+    ' count is its number, a tag the text of its first element of that name ("" when none).
+    Public Function abds(ByVal value As Object) As Integer
+        Return CInt(Val(value))
     End Function
-    Public Sub abdt(ByVal arg1 As Object)
+    ' zvk: how many values that register holds for the company and the year chosen.
+    Public Sub abdt(ByVal register As Object)
+        Dim ds As DataSet = New W23ACBLL.FinancialTag_BLL().GetData_Compare(Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear, CLSCompny.c_CompId)
+        zvk = If(ds Is Nothing OrElse ds.Tables.Count = 0, 0, ds.Tables(0).Select("FrmType = '" & CStr(register) & "'").Length)
     End Sub
-    Public Function abdu(ByVal arg1 As Object) As Object
-        Return Nothing
+    Public Function abdu(ByVal tagName As Object) As String
+        Dim nodes As System.Xml.XmlNodeList = zvq.GetElementsByTagName(CStr(tagName))
+        If nodes.Count = 0 Then Return ""
+        Return nodes.Item(0).InnerText.Trim
     End Function
     Public Function abdy() As Object
         Return Nothing
@@ -19,11 +26,13 @@ Partial Class cls_ImportForm23AC
     Friend NotInheritable Class Arabi_Import23AC
         Public Const VISIBLE_TRUE As String = ""
     End Class
-    Friend Const ART62_DATI As String = ""
-    Friend ART62_MAGAZZINO As Object
-    Friend ART62_QUOTIDIANO As Object
-    Friend ART62_TIPO_RET As Object
-    Friend ART62_TOTALE_COMPONENTI As Object
+    ' A file's part, its kind (warehouse or daily journal) and its number of values, and the registers
+    ' the values of each kind are saved in (financial tags of that form type).
+    Friend Const ART62_DATI As String = "ART62_DATI"
+    Friend Const ART62_MAGAZZINO As String = "MAGAZZINO"
+    Friend Const ART62_QUOTIDIANO As String = "QUOTIDIANO"
+    Friend Const ART62_TIPO_RET As String = "ART62_TIPO_RET"
+    Friend Const ART62_TOTALE_COMPONENTI As String = "ART62_TOTALE_COMPONENTI"
     Friend Function changersrcd(ByVal arg1 As Object) As Object
         Return Nothing
     End Function
@@ -244,9 +253,9 @@ Partial Class cls_ImportForm23AC
             End Get
         End Property
     End Class
-    Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_NOME As Object
+    Friend Const CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_NOME As String = "CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI"
     Friend CONTAB_GIORNALE_IVA_VENDITE_CORRISPETTIVI_PERIODO_IMPOSTA As Object
-    Friend CONTAB_GIORNALI_NOME As Object
+    Friend Const CONTAB_GIORNALI_NOME As String = "CONTAB_GIORNALI"
     Friend CONTAB_GIORNALI_PERIODO_IMPOSTA As Object
     Friend Function CopyFile(ByVal sourcePath As Object, ByVal targetPath As Object) As Boolean
         System.IO.File.Copy(CStr(sourcePath), CStr(targetPath), True)
@@ -271,11 +280,11 @@ Partial Class cls_ImportForm23AC
         If nodes.Count = 0 Then Return ""
         Return nodes.Item(0).InnerText.Trim
     End Function
-    Friend Const GIOR_IVA_ALREADY_IMPORTED As String = ""
-    Friend ID_CODICE_FORNITURA As Object
+    Friend Const GIOR_IVA_ALREADY_IMPORTED As String = ": its daily journal is already imported for the year. Import it again?"
+    Friend Const ID_CODICE_FORNITURA As String = "ID_CODICE_FORNITURA"
     Friend Sub importAttachment()
     End Sub
-    Friend Const INFO_ALREADY_IMPORTED As String = ""
+    Friend Const INFO_ALREADY_IMPORTED As String = ": its warehouse register is already imported for the year. Import it again?"
     ' The instance's contexts (table Context: ContextId, FYear = the year its period ends). The
     ' database keeps no numbered context tables, so get_context finds none in them.
     Friend Sub load_contexts()
@@ -405,14 +414,23 @@ Partial Class cls_ImportForm23AC
     Friend StrFPFRN As Object
     Friend TransactionScopePb As Object
     Friend Const VServerName As String = ""
-    Public Function zvw(Optional ByVal arg1 As Object = Nothing) As Object
-        Return Nothing
+    ' True when the register abdt counted already holds values for the year.
+    Public Function zvw(Optional ByVal register As Object = Nothing) As Boolean
+        Return zvk > 0
     End Function
     Public Sub zvx(Optional ByVal arg1 As Object = Nothing)
     End Sub
     Public Sub zvy()
     End Sub
-    Public Sub zvz(ByVal arg1 As Object)
+    ' Saves the file's values (each element of its ART62_DATI part and its amount) in that register.
+    Public Sub zvz(ByVal register As Object)
+        m_ReadTags.Clear()
+        For Each tag As System.Xml.XmlNode In zvq.DocumentElement.ChildNodes
+            If tag.NodeType = System.Xml.XmlNodeType.Element AndAlso tag.Name <> ART62_TIPO_RET AndAlso tag.Name <> ART62_TOTALE_COMPONENTI Then
+                m_ReadTags.Add(New KeyValuePair(Of String, Double)(tag.Name, Val(tag.InnerText.Trim)))
+            End If
+        Next
+        SaveTagData(register)
     End Sub
     Public Sub zwa()
     End Sub

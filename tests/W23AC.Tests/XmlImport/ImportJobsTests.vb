@@ -25,5 +25,27 @@ Namespace XmlImport
             Assert.Equal("Managing Director", kmp.Rows(1)(2))
             Assert.Equal("U72200MH2009PTC191234", Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'DF_CIN'").Rows(0)(0))
         End Sub
+
+        <Fact>
+        Public Sub Form23ACManyFilesImportSavesEachFilesValuesAndMovesTheOthers()
+            ' The chosen folder: a zipped warehouse file, and a file that is no zip.
+            Dim folder As String = Path.Combine(m_Folder, "Many")
+            Directory.CreateDirectory(folder)
+            Using zip = Compression.ZipFile.Open(Path.Combine(folder, "Warehouse.zip"), Compression.ZipArchiveMode.Create)
+                Compression.ZipFileExtensions.CreateEntryFromFile(zip, Fixture("Art62.xml"), "Art62.xml")
+            End Using
+            File.Copy(Fixture("ProfitLoss.xml"), Path.Combine(folder, "Other.xml"))
+            m_PickFile = folder
+            Call New cls_ImportForm23AC().ImportDataFromMultipleFiles() ' as its menu item (M6:578)
+            Pump(300)
+            Dim saved = Rows("SELECT ElementName, Amount, FYear FROM FinancialTag WHERE FrmType = 'CONTAB_GIORNALI' ORDER BY ID")
+            Assert.True(saved.Rows.Count = 2, String.Join("|", m_Messages))
+            Assert.Equal("TradeReceivables", saved.Rows(1)(0))
+            Assert.Equal(185000.0, CDbl(saved.Rows(1)(1)))
+            Assert.Equal(2023, CInt(saved.Rows(1)(2)))
+            Assert.True(File.Exists(Path.Combine(folder, "Imported", "Other.xml")))
+            Assert.True(File.Exists(Path.Combine(folder, "Warehouse.zip")))
+            Assert.Contains(m_Messages, Function(m) m.StartsWith("Import terminato"))
+        End Sub
     End Class
 End Namespace

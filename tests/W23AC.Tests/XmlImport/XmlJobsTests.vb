@@ -50,8 +50,13 @@ Namespace XmlImport
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_PickFile IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
                     ' Mono's file dialog: the file name goes into its name box, then Open.
                     Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
-                    all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = m_PickFile
-                    all.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                    Dim tree = all.OfType(Of TreeView)().FirstOrDefault()
+                    If tree IsNot Nothing Then ' its folder dialog: the folder is chosen (as its tree would), then OK
+                        DirectCast(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = m_PickFile
+                    Else
+                        all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = m_PickFile
+                    End If
+                    all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "OK").PerformClick()
                     m_PickFile = Nothing
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
