@@ -189,10 +189,10 @@ Partial Class Frm_CompanyMas
     End Sub
 
     ''' <summary>The designer gives its controls no place or size, so they would pile up at the
-    ''' top left: each field is set in a flow, with its name beside it, the new-company fields
-    ''' and Save first. Untitled labels and empty frames stay out of the flow.</summary>
+    ''' top left: each field is set in a flow, with its name beside it, the new-company fields,
+    ''' Save, and the CIN with its prefill button first. Untitled labels and empty frames stay out of the flow.</summary>
     Private Sub ArrangeFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim first As Control() = {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password, Button_Save}
+        Dim first As Control() = {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password, Button_Save, txtCINNo, btnPreFill}
         Dim all As New List(Of Control)(first)
         For Each c As Control In Me.Controls
             If Array.IndexOf(first, c) < 0 Then all.Add(c)

@@ -7,6 +7,47 @@ Namespace XmlImport
     ' The import jobs: MGT-7 (M9:843), the multi-file import (M9:889) and Form 23AC's many files (M6:578).
     Partial Public Class XmlJobsTests
 
+        ' A control a user reaches: shown, with a size, inside the form's client area.
+        Private Shared Sub AssertReachable(ByVal frm As Form, ByVal ctl As Control)
+            Dim r As Drawing.Rectangle = frm.RectangleToClient(ctl.RectangleToScreen(ctl.ClientRectangle))
+            Assert.True(ctl.Visible AndAlso r.Width > 0 AndAlso r.Height > 0 AndAlso frm.ClientRectangle.Contains(r), ctl.Name & " at " & r.ToString())
+        End Sub
+
+        ' Runs the multi-file import as its menu item (M9:889) does, on a folder holding the files: its
+        ' dialog lists them, Check All ticks them and Import imports them; the list is handed back.
+        Private Function ImportMany(ParamArray files() As String) As ListView
+            Dim folder As String = Path.Combine(m_Folder, "Multi")
+            Directory.CreateDirectory(folder)
+            For Each f As String In files
+                File.Copy(f, Path.Combine(folder, Path.GetFileName(f)))
+            Next
+            Dim list As ListView = Nothing
+            m_Drive = Function(dialog As Form)
+                          If Not TypeOf dialog Is frm_multi_import Then Return False
+                          list = Field(Of ListView)(dialog, "lvw_files")
+                          For Each ctl As Control In {list, Field(Of CheckBox)(dialog, "ChkAll"), Field(Of Button)(dialog, "BtnImport")}
+                              AssertReachable(dialog, ctl)
+                          Next
+                          Field(Of CheckBox)(dialog, "ChkAll").Checked = True
+                          Field(Of Button)(dialog, "BtnImport").PerformClick()
+                          dialog.BeginInvoke(New MethodInvoker(AddressOf dialog.Close)) ' after the import
+                          Return True
+                      End Function
+            m_PickFile = folder
+            Call New ClsImportMultiXMLFormAoc4().ImportMultiAoc_4()
+            Return list
+        End Function
+
+        <Fact>
+        Public Sub MultiFileImportImportsTheTickedFilesAndMarksTheirRows()
+            StartMcaHost()
+            Dim list = ImportMany(Fixture("AOC4.xml"))
+            Assert.True(list.Items(0).SubItems(3).Text = "Data Imported Successfully.", String.Join("|", m_Messages))
+            Assert.Equal(Drawing.Color.LightGreen, list.Items(0).BackColor)
+            Assert.Equal("2023-03-31", Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'").Rows(0)(0))
+            Assert.Contains("Import multiform is complete.", m_Messages)
+        End Sub
+
         <Fact>
         Public Sub MGT7ImportMakesTheCompanyAndItsDirectors()
             StartMcaHost()

@@ -58,6 +58,8 @@ Namespace XmlImport
                     End If
                     all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "OK").PerformClick()
                     m_PickFile = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_Drive IsNot Nothing AndAlso m_Drive(f) Then
+                    m_UnderTest.Add(f) ' a dialog the test works in (m_Drive)
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
@@ -67,6 +69,7 @@ Namespace XmlImport
         End Sub
 
         Private m_PickFile As String
+        Private m_Drive As Func(Of Form, Boolean)
 
         Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
             Return DirectCast(form.Controls.Find(name, True)(0), T)
@@ -214,6 +217,8 @@ Namespace XmlImport
             frm.SendOption(0, False)
             frm.Show()
             Pump(300)
+            AssertReachable(frm, Field(Of TextBox)(frm, "txtCINNo"))
+            AssertReachable(frm, Field(Of Button)(frm, "btnPreFill"))
             Field(Of TextBox)(frm, "txtCINNo").Text = "U72200MH2009PTC191234"
             Field(Of Button)(frm, "btnPreFill").PerformClick()
             Pump(300)
@@ -270,26 +275,10 @@ Namespace XmlImport
             Assert.Contains("DCA_Captcha Verification", m_Messages)
         End Sub
 
-        ' Runs frm_multi_import on the files, as ImportMultiAoc_4 hands them over, with every row checked.
-        Private Function ImportMany(ParamArray files() As String) As ListView
-            Dim frm As New frm_multi_import
-            m_UnderTest.Add(frm)
-            frm.SendOption(files)
-            frm.Show()
-            Pump(300)
-            Dim list = Field(Of ListView)(frm, "lvw_files")
-            For Each item As ListViewItem In list.Items
-                item.Checked = True
-            Next
-            Field(Of Button)(frm, "BtnImport").PerformClick()
-            Pump(1500)
-            Return list
-        End Function
-
         <Fact>
         Public Sub FinancialStatementImportCreatesTheCompanyFromTheFileAndThePrefill()
             StartMcaHost()
-            Dim list = ImportMany(Fixture("FinancialStatement.xml"))
+            ImportMany(Fixture("FinancialStatement.xml"))
             ' The company is made from the file and the prefill. What follows (directors and the
             ' rest) waits on the hidden dv.aavc.aaam, which CreateCompany hands back as its result.
             Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
