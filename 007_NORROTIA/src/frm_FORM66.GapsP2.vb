@@ -1,15 +1,16 @@
-' Members that frm_FORM66 uses and no piece declares, written from their callers.
-' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' Members that frm_FORM66 uses and no piece declares, written from their callers: the names of the
+' tables and columns that XMLData66_BLL hands back.
 Partial Public Class frm_FORM66
-    Private Const XBRLTable As Integer = 0
-    Private Const TCompanyDetails As Integer = 0
-    Private Const CNCompanyName As Integer = 0
-    Private Const TCodeDirectors As Integer = 0
-    Private Const CNCodeDirectorAddress As Integer = 0
-    Private Const CNCodeDirectorPosition As Integer = 0
-    Private Const CNCodeDirectorName As Integer = 0
-    Private Const CNID As Integer = 0
-    ' The Data column of the saved rows (tblGeneralInfo: ID, Data, ...).
-    Private Const CNData As Integer = 1
+    ' The values saved for the year (GetData(FYear, ...): tblGeneralInfo, ID, Data, ...).
+    Private Const XBRLTable As String = "tblGeneralInfo"
+    ' The company's details: the table the data layer's second query fills (PARACOMP, read as ID).
+    Private Const TCompanyDetails As String = "ID"
+    Private Const CNCompanyName As String = "CompanyName"
+    ' The signatories the company may sign with (GetData(CompID): ScheduleData, read as tbl_XMLData66).
+    Private Const TCodeDirectors As String = "tbl_XMLData66"
+    Private Const CNCodeDirectorName As String = "Auditor"
+    Private Const CNCodeDirectorAddress As String = "Auditor_firm"
+    Private Const CNCodeDirectorPosition As String = "Auditor_lastname"
+    Private Const CNID As String = "ID"
+    Private Const CNData As String = "Data"
 End Class

@@ -285,7 +285,7 @@ Partial Class frm_FORM66
         Me.dtp_dated.Checked = True
         Me.dtp_dated.Font = New System.Drawing.Font("Cambria", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtp_dated.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.dtp_dated.Location = New System.Drawing.Point(440, 656)
+        Me.dtp_dated.Location = New System.Drawing.Point(440, 648)
         Me.dtp_dated.Name = "dtp_dated"
         Me.dtp_dated.ShowCheckBox = True
         Me.dtp_dated.Size = New System.Drawing.Size(119, 21)

@@ -99,6 +99,12 @@ Namespace XmlImport
             frm.Show()
             Pump()
             Dim year As Integer = Global.Brasatia.W23ACLib.fnGetCurrentYear()
+            For Each name In {"dt_finyearPeriodFRom", "dt_finyearPeriodTo", "dt_frmAGMDate", "txt_frmAuthCapital", "cmb_signdby", "dtp_dated", "btn_Save", "Button1"}
+                XmlJobsTests.AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            ' The signatory list holds the company's auditor, the first chosen.
+            Assert.Equal("R Shah", Field(Of ComboBox)(frm, "cmb_signdby").Text.Trim)
+            Assert.Equal("", Field(Of TextBox)(frm, "txt_frmAuthCapital").Text)
             Dim fromDate = Field(Of DateTimePicker)(frm, "dt_finyearPeriodFRom")
             fromDate.Checked = True
             fromDate.Value = New Date(year, 4, 1)
@@ -115,6 +121,16 @@ Namespace XmlImport
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(800)
             Assert.Contains("Record saved successfully.", m_Messages)
+            ' Reopened, the screen shows what was saved.
+            Dim again As New frm_FORM66
+            m_UnderTest.Add(again)
+            again.SendOption("FORM66")
+            again.Show()
+            Pump()
+            Assert.Equal("500000", Field(Of TextBox)(again, "txt_frmAuthCapital").Text)
+            Assert.Equal(New Date(year + 1, 9, 20), Field(Of DateTimePicker)(again, "dt_frmAGMDate").Value.Date)
+            Assert.Equal("R Shah", Field(Of ComboBox)(again, "cmb_signdby").Text.Trim)
+            again.Close()
             Dim made = Written(Application.StartupPath, "Temp*.xml", Sub() Field(Of Button)(frm, "Button1").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
@@ -172,6 +188,7 @@ Namespace XmlImport
             frm.SendOption("Equity Capital")
             frm.Show()
             Pump()
+            XmlJobsTests.AssertPlaced(Field(Of Button)(frm, "cmd_Generate"))
             Dim made = Written(Path.Combine(Application.StartupPath, "Layout"), "*.xml", Sub() Field(Of Button)(frm, "cmd_Generate").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
