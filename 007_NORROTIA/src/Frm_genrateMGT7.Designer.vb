@@ -2369,6 +2369,10 @@ Partial Class Frm_genrateMGT7
         Me.Controls.Add(Me.cmd_prefill)
         Me.cmd_Generate = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.cmd_Generate)
+        ' Beside the other buttons of the bottom row.
+        Me.cmd_Generate.Location = New System.Drawing.Point(370, 576)
+        Me.cmd_Generate.Size = New System.Drawing.Size(140, 24)
+        Me.cmd_Generate.Text = "Generate XML"
         Me.rad_cinNotAllocate = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.rad_cinNotAllocate)
         Me.rad_CinAllocate = New System.Windows.Forms.RadioButton()
