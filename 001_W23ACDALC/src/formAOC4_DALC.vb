@@ -203,6 +203,7 @@ Public Class formAOC4_DALC
             ' result depends on the value the caller passed in.
             If webEx.Message = "OK" Then
                 Dim CommitFlag As Boolean = conObj.Commit
+                isInserted = CommitFlag
             Else
                 isInserted = False
                 Dim CommitFlag As Boolean = conObj.RollBack
@@ -232,6 +233,13 @@ Public Class formAOC4_DALC
         Try
             If conObj.Open Then
                 Comm = New OleDbCommand
+                ' The answers saved on the screen for the year, read back by their keys (FlagC1); those
+                ' of its three previous years (lblYear1..3) are saved under those years.
+                For n As Integer = 0 To 3
+                    Comm.Parameters.AddWithValue("@FYear" & n, fyear - n)
+                Next
+                aParent.Add("select * from Form_AOC4 where (FYear = ? and FlagC1 not like '%lblYear_') or (FYear = ? and FlagC1 like '%lblYear1') or (FYear = ? and FlagC1 like '%lblYear2') or (FYear = ? and FlagC1 like '%lblYear3')")
+                aChild.Add("Form_AOC4")
                 ' Each query joins the four tables on financial year and id columns. The year
                 ' is concatenated into the SQL as an integer, not passed as a parameter.
                 Dim i As Integer = aParent.Add("select Form_AOC4.*,Frm_AOC4Ex.*,Aoc4Party.*,AocPartyTras.* from Form_AOC4,Frm_AOC4Ex,Aoc4Party,AocPartyTras where Form_AOC4.AocFyear = Frm_AOC4Ex.FrmAocFyear and Form_AOC4.FAocId = Frm_AOC4Ex.FrmAocId and Frm_AOC4Ex.FrmAocFyear = Aoc4Party.EAocFyear and Frm_AOC4Ex.FrmAocId = Aoc4Party.EAocId and Aoc4Party.EPartyCode = AocPartyTras.TAocFyear WHERE Form_AOC4.AocFyear>=" & fyear & " AND Form_AOC4.AocFyear<=" & fyear - 1 & " AND Form_AOC4.AocFyear<=" & fyear - 1 & ";")

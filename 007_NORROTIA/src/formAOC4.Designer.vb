@@ -6,7 +6,7 @@ Partial Class formAOC4
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.KeyDown, BackgroundWorker.DoWork, AxSpreadsheet2.KeyDownEvent
+    Private Sub InitializeComponent()
         Dim BaloonToolTip1 As WebControl.CBalloonToolTip
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(formAOC4))
         BaloonToolTip1 = New WebControl.CBalloonToolTip()
@@ -1652,8 +1652,8 @@ Partial Class formAOC4
         Me.gbDateChange.PerformLayout()
         Me.btnColumns = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnColumns)
-        Me.btnSave = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btnSave)
+        ' The Save the designer shows (btnOK) is the one the save handles.
+        Me.btnSave = Me.btnOK
         Me.btn_cancel = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_cancel)
         Me.exlOpr = New AxOWC11.AxSpreadsheet()
@@ -2034,6 +2034,7 @@ Partial Class formAOC4
         Me.Controls.Add(Me.__na12871fee210fb8619291eae)
         Me.__nba3f41a0f9a89d07b7bfb26e = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__nba3f41a0f9a89d07b7bfb26e)
+        PlaceAnswers()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -14,18 +14,39 @@ Partial Class formAOC4
     Private CBcaph7_2 As New WebControl.WebCombo
     Private Sub CertBind()
     End Sub
-    Private ColumnCodeName As Object
-    Private ColumnCodeName1 As Object
-    Private ColumnCodeName2 As Object
-    Private ColumnID As Object
-    Private Column_Value As Object
+    ' The saved answers (Form_AOC4) the display helpers look up: a row by its key (FlagC1), its value and id.
+    Private Const ColumnCodeName As String = "FlagC1 = '"
+    Private Const ColumnCodeName1 As String = "FlagC1 = 'Amount_"
+    Private Const ColumnCodeName2 As String = "FlagC1 = 'value_"
+    Private Const ColumnID As String = "Id"
+    Private Const Column_Value As String = "DataInput"
     Private ComboBox2 As Object
-    Private DataTableName As Object
+    Private Const DataTableName As String = "Form_AOC4"
     Private Sub DisplayData()
     End Sub
     Private Sub ExpenditureBind()
     End Sub
+    ' Each answer SavingBind writes, shown again with its row's id, so the next save updates it (the two
+    ' certificate lists, which nothing fills here, apart).
     Private Sub FillFormData()
+        DisplayItems(Label1, TextBox1)
+        DisplayItems(Label2, TextBox2)
+        DisplayItems(Label3, TextBox3)
+        DisplayItems1(Label4, TextBox4)
+        DisplayItems(Label6, TextBox5)
+        DisplayItems(Label7, TextBox6)
+        DisplayItems(Label8, TextBox7)
+        For Each year As Label In {lblYear1, lblYear2, lblYear3}
+            DisplayLabel(lblAmount, year)
+        Next
+        DisplayItems(lblAmount, lblYear1, txtAmount1)
+        DisplayItems(lblAmount, lblYear2, txtAmount2)
+        DisplayItems(lblAmount, lblYear3, txtAmount3)
+        DisplayItems2(lblValue, lblYear1, txtValue1)
+        DisplayItems2(lblValue, lblYear2, txtValue2)
+        DisplayItems2(lblValue, lblYear3, txtValue3)
+        DisplayFromDataSet(lbl_poli, rb_ploiY, rb_ploiN)
+        DisplayItems(lbl_othSpecify, Txt_othsefy)
     End Sub
     Private Sub FormatExcelRecords()
     End Sub
@@ -198,4 +219,29 @@ Partial Class formAOC4
     Friend WithEvents TextBox5 As New TextBox
     Friend WithEvents TextBox6 As New TextBox
     Friend WithEvents TextBox7 As New TextBox
+    ' The answers the save reads, a row each beside their labels on a panel under the tabs; a label
+    ' with no key of its own is keyed by its name, so each answer is saved and found again apart.
+    Private ReadOnly pnlAnswers As New Panel With {.Name = "pnlAnswers", .AutoScroll = True}
+    Private Sub PlaceAnswers()
+        Dim rows As Control()() = {New Control() {Label1, TextBox1}, New Control() {Label2, TextBox2}, New Control() {Label3, TextBox3},
+            New Control() {Label4, TextBox4}, New Control() {Label6, TextBox5}, New Control() {Label7, TextBox6}, New Control() {Label8, TextBox7}}
+        Dim keys As Label() = {Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label40, lbl_poli, lbl_othSpecify}
+        Dim names As String() = Split("Label1 Label2 Label3 Label4 Label5 Label6 Label7 Label8 Label40 lbl_poli lbl_othSpecify")
+        For i As Integer = 0 To keys.Length - 1
+            If keys(i).Name = "" Then keys(i).Name = names(i)
+            If CStr(keys(i).Tag) = "" Then keys(i).Tag = keys(i).Name
+        Next
+        pnlAnswers.Controls.Clear()
+        pnlAnswers.SetBounds(TabControl1.Left, TabControl1.Bottom + 6, TabControl1.Width, rows.Length * 28 + 8)
+        For i As Integer = 0 To rows.Length - 1
+            If rows(i)(0).Text = "" Then rows(i)(0).Text = rows(i)(0).Name
+            rows(i)(0).SetBounds(5, 8 + i * 28, 300, 20) : rows(i)(1).SetBounds(310, 5 + i * 28, 480, 22)
+            pnlAnswers.Controls.AddRange(rows(i))
+        Next
+        Controls.Add(pnlAnswers) : pnlAnswers.BringToFront()
+    End Sub
+    ' The reload the form's worker starts on load (formAOC4_Load), on the form's own thread.
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Me.Invoke(New FBE(AddressOf ReloadData))
+    End Sub
 End Class

@@ -312,21 +312,41 @@ Namespace XmlImport
             Assert.Contains("frm_XMLGen20B", opened)
         End Sub
 
+        ' A control a user reaches: shown, with a size, inside its container's client area.
+        Friend Shared Sub AssertPlaced(ByVal c As Control)
+            Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0 AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString())
+        End Sub
+
         <Fact>
-        Public Sub FormAOC4SavesItsAnswersForTheYear()
-            Dim frm As New formAOC4
-            m_UnderTest.Add(frm)
-            frm.SendOption()
-            frm.Show()
+        Public Sub FormAOC4SavesItsAnswersForTheYearAndReloadsThem()
+            Dim open = Function() As formAOC4
+                           Dim f As New formAOC4
+                           m_UnderTest.Add(f)
+                           f.SendOption()
+                           f.Show()
+                           Pump(800)
+                           Return f
+                       End Function
+            Dim frm = open()
+            Dim ctl = Function(f As Form, name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Control)
+            For Each name In {"TextBox1", "TextBox2", "btnSave"}
+                AssertPlaced(ctl(frm, name))
+            Next
+            ctl(frm, "TextBox1").Text = "CSR committee formed"
+            ctl(frm, "TextBox2").Text = "Education"
+            DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
-            ' The answer boxes the save reads (made with the form).
-            Dim ctl = Function(name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
-            ctl("TextBox1").Text = "CSR committee formed"
-            ctl("TextBox2").Text = "Education"
-            DirectCast(ctl("btnSave"), Button).PerformClick()
+            ' An edit to a saved answer updates its row.
+            ctl(frm, "TextBox2").Text = "Health"
+            DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
-            Dim saved = Rows("SELECT DataInput FROM Form_AOC4")
-            Assert.True(saved.Rows.Cast(Of DataRow).Any(Function(r) CStr(r(0)) = "CSR committee formed"), String.Join("|", m_Messages))
+            frm.Close()
+            Dim again = open()
+            Assert.Equal("CSR committee formed", ctl(again, "TextBox1").Text)
+            Assert.Equal("Health", ctl(again, "TextBox2").Text)
+            Dim saved = Rows("SELECT DataInput FROM Form_AOC4 WHERE DataInput IN ('CSR committee formed', 'Education', 'Health')")
+            Assert.True(saved.Rows.Count = 2, String.Join("|", m_Messages))
+            Assert.Contains("Form AOC-4 details saved successfully.", m_Messages)
         End Sub
 
         <Fact>
