@@ -113,6 +113,7 @@ Partial Class frm_GenerateXmlNew
                     DirectCast(row(i), RadioButton).Checked = (i = Val(data))
                 ElseIf TypeOf row(i) Is DateTimePicker Then
                     If Val(data) > 0 Then DirectCast(row(i), DateTimePicker).Value = WebControlCS.UtilHelper.NumberToDate(data)
+                    DirectCast(row(i), DateTimePicker).Checked = Val(data) > 0
                 Else
                     row(i).Text = data
                 End If
@@ -221,6 +222,8 @@ Partial Class frm_GenerateXmlNew
             For Each c As Control In row.Skip(1)
                 c.Name = names(c)
                 If TypeOf c Is RadioButton Then c.Text = c.Name
+                ' A date is entered by ticking it: one left unticked saves no date.
+                If TypeOf c Is DateTimePicker Then DirectCast(c, DateTimePicker).ShowCheckBox = True : DirectCast(c, DateTimePicker).Checked = False
                 c.SetBounds(x, 0, If(TypeOf c Is RadioButton, 230, 320), 24) : inputs.Controls.Add(c) : x += c.Width + 5
             Next
             page.Controls.Add(row(0)) : page.Controls.Add(inputs) : y += 30

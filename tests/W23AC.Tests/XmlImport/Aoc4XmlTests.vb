@@ -42,6 +42,10 @@ Namespace XmlImport
             Ctl(Of TextBox)(frm, "txtInfo15").Text = "first"
             Ctl(Of RadioButton)(frm, "rdoInfo29b").Checked = True
             Ctl(Of TextBox)(frm, "txt_frmAuthCapital").Text = "500000"
+            ' A date is written only when ticked.
+            Dim agm = Ctl(Of DateTimePicker)(frm, "ctlInfo02")
+            agm.Checked = True
+            agm.Value = New Date(2023, 9, 20)
             Ctl(Of Button)(frm, "btn_Save").PerformClick()
             Pump(500)
             Ctl(Of TextBox)(frm, "txtInfo15").Text = "second"
@@ -66,6 +70,8 @@ Namespace XmlImport
             Assert.Single(root.Elements("Info15"))
             Assert.Equal("2", root.Element("Info29").Value.Trim())
             Assert.Equal("500000", root.Element("frmAuthCapital").Value.Trim())
+            Assert.Equal("20230920", root.Element("Info02").Value.Trim())
+            Assert.Equal("", root.Element("Info01").Value.Trim())
             ' Opened again for the year, the screen shows the values saved last.
             frm.Close()
             Dim again As New frm_GenerateXmlNew
@@ -76,6 +82,7 @@ Namespace XmlImport
             Assert.Equal("second", Ctl(Of TextBox)(again, "txtInfo15").Text)
             Assert.True(Ctl(Of RadioButton)(again, "rdoInfo29b").Checked)
             Assert.Equal("500000", Ctl(Of TextBox)(again, "txt_frmAuthCapital").Text)
+            Assert.True(Ctl(Of DateTimePicker)(again, "ctlInfo02").Checked AndAlso Not Ctl(Of DateTimePicker)(again, "ctlInfo01").Checked)
         End Sub
     End Class
 End Namespace
