@@ -163,6 +163,9 @@ Public Class GenXML23ACA_DALC
                 cmd.Parameters.Add(New OleDbParameter("FYear", FYear))
                 param.Add("select GenXML23ACA.*, Id as _id from GenXML23ACA where FYear = ?")
                 datacolumn.Add("generateXML23ACA")
+                ' The same rows for the older 23ACA screen, which keeps a row's Id in the column it reads as TurnoverForex.
+                param.Add("select GenXML23ACA.*, Id as TurnoverForex from GenXML23ACA where FYear = ?")
+                datacolumn.Add("DATA_GenXML23ACA_DEFAULT")
 
                 cmd.CommandType = CommandType.Text
 

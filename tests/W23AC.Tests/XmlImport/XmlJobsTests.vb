@@ -131,19 +131,35 @@ Namespace XmlImport
             Dim main As New MdiMain
             m_UnderTest.Add(main)
             gg_MdiMain = main
-            Dim frm As New frm_GenerateXML23ACA
-            m_UnderTest.Add(frm)
-            frm.SendOption()
-            frm.Show()
-            Pump()
+            Dim open = Function() As frm_GenerateXML23ACA
+                           Dim f As New frm_GenerateXML23ACA
+                           m_UnderTest.Add(f)
+                           f.SendOption()
+                           f.Show()
+                           Pump()
+                           Return f
+                       End Function
+            Dim frm = open()
+            For Each name In {"gdv_23ACA", "btn_Save", "btn_gen_PDF"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
             Dim grid = Field(Of DataGridView)(frm, "gdv_23ACA")
             Dim r As Integer = grid.Rows.Add()
             grid.Rows(r).Cells(0).Value = "8471"
-            grid.Rows(r).Cells(2).Value = "1500"
+            grid.Rows(r).Cells(2).Value = "1200"
             grid.Rows(r).Cells(3).Value = "84713010"
             grid.Rows(r).Cells(5).Value = "100"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(500)
+            frm.Close()
+            ' Reopened, the grid shows the saved row, and an edit to it updates that row.
+            frm = open()
+            grid = Field(Of DataGridView)(frm, "gdv_23ACA")
+            Assert.Equal("1200", CStr(grid.Rows(0).Cells(2).Value))
+            grid.Rows(0).Cells(2).Value = "1500"
+            Field(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Assert.Equal(1500.0, CDbl(Rows("SELECT Turnover_Pro_service_Cat FROM GenXML23ACA").Rows.Cast(Of DataRow).Single()(0)))
             Dim folder As String = Path.Combine(Application.StartupPath, "Excel_Files")
             Directory.CreateDirectory(folder)
             Dim before = Directory.GetFiles(folder)
