@@ -5471,10 +5471,10 @@ CREATE VIEW [Form23ACLayout] AS
   UNION ALL SELECT DISTINCT 1, [Glcm_Year], [Cc_Glcm], 3, 0, NULL, 2, 'Form23ACBalanceSheet', [Cc_Glcm], 1, 0 FROM [Form23ACBalanceSheet]
   UNION ALL SELECT 2, NULL, 'Form23AC', 2, 0, NULL, 0, NULL, NULL, 0, 0;
 -- The sections its check reads: fixed assets (the year's fixed asset figures), audit status (the auditors
--- saved), directors (the directors saved), general details (1 when details of subsidiary companies are saved,
+-- saved), directors (the directors the director master saved), general details (1 when details of subsidiary companies are saved,
 -- else 2) and those details (the subsidiary companies saved).
 CREATE VIEW [Form23ACFixAssets] AS SELECT * FROM [Form23ACBalanceSheet] WHERE [Cc_Glcm] LIKE '%FixedAssets%' OR [Cc_Glcm] LIKE '%PropertyPlantAndEquipment%' OR [Cc_Glcm] LIKE '%TangibleAssets%';
 CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [auditor_name] AS [Descr], [membership_num] AS [MembershipNo] FROM [AuditorMaster];
-CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMas];
+CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMast];
 CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
 CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];

@@ -44,7 +44,7 @@ Namespace XmlImport
             Dim items = Field(Of ListView)(list, "lvw_Errorlist").Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToList()
             Assert.Equal({"Please enter the directors of the company in the director master.", "Please enter the particulars of each director in the director master."}, items)
             list.Close()
-            Exec("INSERT INTO DirectorMas (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')")
+            Exec("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')")
             Generate23AC(main)
             Assert.True(File.Exists(result), String.Join("|", m_Messages) & " / " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name)))
             Dim root = Xml.Linq.XDocument.Load(result).Root
