@@ -2398,7 +2398,7 @@ Partial Class frm_XMLGen20B
         Me.Controls.Add(Me.DTBasic_Beginning_year)
         Me.CBDir34_date_given = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.CBDir34_date_given)
-        Me.DTDir34_date = New WebControl.WebCheckBox()
+        Me.DTDir34_date = New System.Windows.Forms.DateTimePicker() With {.ShowCheckBox = True, .Checked = False}
         Me.Controls.Add(Me.DTDir34_date)
         Me.DG_Basic_Info = New GenericDataGridView.GenericDataGridView()
         Me.Controls.Add(Me.DG_Basic_Info)
@@ -2470,7 +2470,7 @@ Partial Class frm_XMLGen20B
     Friend WithEvents TabControlInfo As System.Windows.Forms.TabControl
     Friend WithEvents DTBasic_Beginning_year As System.Windows.Forms.DateTimePicker
     Friend WithEvents CBDir34_date_given As WebControl.WebCheckBox
-    Friend WithEvents DTDir34_date As WebControl.WebCheckBox
+    Friend WithEvents DTDir34_date As System.Windows.Forms.DateTimePicker
     Friend WithEvents DG_Basic_Info As GenericDataGridView.GenericDataGridView
     Friend WithEvents TX_NumShare_Sub As WebControl.WebTextBox
     Friend WithEvents DG_Audit_Dir34 As GenericDataGridView.GenericDataGridView

@@ -7,11 +7,12 @@ Partial Public Class frm_XMLGen20B
     Private Const strMessageBoxText As String = ""
     Friend WithEvents TabPageDir As New TabPage
     Friend WithEvents TabPageDir34 As New TabPage
+    ' The directors' grids (DG_Basic_Info, DG_Audit_Dir34) by column, as Place20B makes them.
     Private Const GRID_Select_COLUMN As Integer = 0
-    Private Const GRID_ReportApprovedOn_COLUMN As Integer = 0
-    Private Const GRID_DateofSigning_COLUMN As Integer = 0
-    Private Const GRID_DirDetailsNumOfShare_COLUMN As Integer = 0
-    Private Const GRID_DirectorMasterId_COLUMN As Integer = 0
+    Private Const GRID_ReportApprovedOn_COLUMN As Integer = 3
+    Private Const GRID_DateofSigning_COLUMN As Integer = 4
+    Private Const GRID_DirDetailsNumOfShare_COLUMN As Integer = 5
+    Private Const GRID_DirectorMasterId_COLUMN As Integer = 2
     Friend WithEvents LBasic_directorsconfirmation As New Label
     Friend WithEvents LBasic_report_approved_on As New Label
     Friend WithEvents LBasic_Beginning_year As New Label
@@ -43,11 +44,11 @@ Partial Public Class frm_XMLGen20B
             Return CLSCompny.c_CompId
         End Get
     End Property
-    Private Const GRID_Direct_ID_COLUMN As Integer = 0
-    Private Const GRID_DirDetailsPercent_COLUMN As Integer = 0
-    Private Const GRID_DirDetailsSigned_COLUMN As Integer = 0
-    Private Const GRID_Dir34_DateOfAuditors_COLUMN As Integer = 0
-    Private Const GRID_Dir34_DateOfSign_COLUMN As Integer = 0
+    Private Const GRID_Direct_ID_COLUMN As Integer = 1
+    Private Const GRID_DirDetailsPercent_COLUMN As Integer = 6
+    Private Const GRID_DirDetailsSigned_COLUMN As Integer = 7
+    Private Const GRID_Dir34_DateOfAuditors_COLUMN As Integer = 3
+    Private Const GRID_Dir34_DateOfSign_COLUMN As Integer = 4
     ' The program's demo flag (set by the registration check).
     Private ReadOnly Property gc_DemoVersion As Boolean
         Get

@@ -153,18 +153,38 @@ Namespace XmlImport
             Field(Of TextBox)(capital, "txtShare_Capital_Total_D3").Text = "500000"
             Field(Of Button)(capital, "BtnSave").PerformClick()
             Pump(800)
-            ' As M6:298 opens the screen; its Generate (Gen_btnApprove) runs the writer for the year it was opened for.
+            Exec("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')")
+            ' As M6:298 opens the screen: the entries its save checks, then its save, then Generate.
             Dim frm As New frm_XMLGen20B
             m_UnderTest.Add(frm)
             frm.SendOption("AOC1")
             frm.Show()
             Pump()
-            Dim year As Integer = CInt(frm.GetType().GetField("F_Year", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))
-            Dim writer As New cls_Generatexml_Form20B(year)
-            Assert.True(writer.Validate())
-            Dim file As String = Path.Combine(m_Folder, "f20B.xml")
-            writer.GenerateXml(file)
+            For Each name In {"CBasic_directors_confirmation", "TXBasic_name_of_director_person_authorized", "TX_NumShare_Sub", "DG_Basic_Info", "DB_Save", "btn_genlexcel"}
+                XmlJobsTests.AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            Field(Of CheckBox)(frm, "CBasic_directors_confirmation").Checked = True
+            Field(Of TextBox)(frm, "TXBasic_name_of_director_person_authorized").Text = "Asha Rao"
+            Field(Of TextBox)(frm, "TX_NumShare_Sub").Text = "1000"
+            Dim approved = Field(Of DateTimePicker)(frm, "DTBasic_report_approved_on").Value.Date
+            Dim director = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(0)
+            Assert.Equal("Asha Rao", director.Cells(8).Value)
+            director.Cells(0).Value = True
+            director.Cells(3).Value = approved
+            director.Cells(5).Value = "100"
+            Field(Of TextBox)(frm, "TXDir34_number_of_fully_paid_bonus_share").Text = "0"
+            Field(Of CheckBox)(frm, "CBDir35").Checked = True
+            Field(Of TextBox)(frm, "CBDir36").Text = "Asha Rao"
+            Field(Of TextBox)(frm, "CBDir37").Text = "None"
+            Field(Of Button)(frm, "DB_Save").PerformClick()
+            Pump(800)
+            Assert.True(m_Messages.Contains("Record saved successfully."), String.Join("|", m_Messages))
+            Assert.Equal("Asha Rao", XmlJobsTests.Rows("SELECT Data FROM A20AC_GENM WHERE Elementname = 'Basic_name_of_director_person_authorized'").Rows(0)(0))
+            Dim made = Written(Application.StartupPath, "*_f20B.pdf", Sub() Field(Of Button)(frm, "btn_genlexcel").PerformClick())
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
+            Dim file As String = made(0)
             Dim xml = Global.System.Xml.Linq.XDocument.Load(file).Root.Element("Form20B")
+            IO.File.Delete(file)
             Assert.Equal("U12345MH2010PTC123456", xml.Element("CIN").Value)
             Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
             Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)

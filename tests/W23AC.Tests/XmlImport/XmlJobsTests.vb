@@ -74,7 +74,7 @@ Namespace XmlImport
             Return cmd
         End Function
 
-        Private Shared Function Rows(ByVal sql As String) As DataTable
+        Friend Shared Function Rows(ByVal sql As String) As DataTable
             ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, "XmlJobsTests")
             Dim con As New ConClass("XmlJobsTests")
             Assert.True(con.Open())

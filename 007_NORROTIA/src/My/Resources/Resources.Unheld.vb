@@ -1,12 +1,13 @@
 ' Resources the code names and no file holds, in their plainest working form: every picture is a
 ' blank placeholder and every text is empty, except the stored values of a choice (SW_YES/SW_NO, SW4..SW7:
-' the first, second, third or no option), which must differ to be read back.
+' the first, second, third or no option; Yes/No, 1 and 0, which the Form 20B grid's Signed column is read
+' against), which must differ to be read back, and the Form 20B screen's check messages.
 Namespace My.Resources
 
     Partial Friend Module Resources
         Friend ReadOnly Property FillNullElement() As String
             Get
-                Return ""
+                Return "Please fill in this entry."
             End Get
         End Property
         Friend ReadOnly Property ConfigMaxFolderName() As String
@@ -16,12 +17,12 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property Yes() As String
             Get
-                Return ""
+                Return "1"
             End Get
         End Property
         Friend ReadOnly Property No() As String
             Get
-                Return ""
+                Return "0"
             End Get
         End Property
         Friend ReadOnly Property SW_YES() As String
@@ -61,7 +62,7 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property CCompulsory() As String
             Get
-                Return ""
+                Return "Please tick this confirmation."
             End Get
         End Property
         ' The ADT-1 sample that frm_AcountADT previews (shipped under Templates\DEF).
@@ -92,17 +93,17 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property ChkdtBasicbaseDateComp() As String
             Get
-                Return ""
+                Return "The report approval date of the director is before the approval date of the report."
             End Get
         End Property
         Friend ReadOnly Property ChkdtBasicbaseDateComp1() As String
             Get
-                Return ""
+                Return "The report approval date of the director is before the beginning of the year."
             End Get
         End Property
         Friend ReadOnly Property ChkdtBasicbaseDateComp2() As String
             Get
-                Return ""
+                Return "The date of signing is after the report approval date of the director."
             End Get
         End Property
         Friend ReadOnly Property ApplicationName() As String
@@ -167,22 +168,22 @@ Namespace My.Resources
         End Property
         Friend ReadOnly Property ChkDir34Audit() As String
             Get
-                Return ""
+                Return "A director chosen for the report is also chosen among the auditors."
             End Get
         End Property
         Friend ReadOnly Property ChkIsinSecContr() As String
             Get
-                Return ""
+                Return "The shares of the chosen directors exceed the number of shares subscribed."
             End Get
         End Property
         Friend ReadOnly Property ChkRound() As String
             Get
-                Return ""
+                Return "Please choose at least one director."
             End Get
         End Property
         Friend ReadOnly Property ChkSaveSuccess() As String
             Get
-                Return ""
+                Return "Record saved successfully."
             End Get
         End Property
     End Module
