@@ -208,7 +208,7 @@ Partial Class frm_XMLGen20B
     ''' DebuggerStepThrough attribute makes the debugger step over this routine instead of into it.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub ifm() Handles DataGridView1.DataError, DataGridView1.EditingControlShowing, DataGridView1.CellValueChanged, tB20bmiTotEvalFin.KeyDown, DataGridView5.CurrentCellDirtyStateChanged, BackgroundWorker1.DoWork
+    Private Sub ifm()
         ' Must exist before the grids are constructed, because both GenericDataGridView instances
         ' receive it in their constructors.
         Me.components = New System.ComponentModel.Container

@@ -51,9 +51,10 @@ Partial Public Class frm_XMLGen20B
             grid.Columns(1).Visible = False : grid.Columns(2).Visible = False
         Next
         TabControlInfo.SetBounds(TabControl1.Left, TabControl1.Top, TabControl1.Width, TabControl1.Height)
-        TabControlInfo.BringToFront()
-        DB_Save.Text = "Save" : DB_Save.SetBounds(620, 538, 110, 28) : DB_Save.BringToFront()
-        btn_genlexcel.Text = "Generate" : btn_genlexcel.SetBounds(740, 538, 110, 28) : btn_genlexcel.BringToFront()
+        DB_Save.Text = "Save" : DB_Save.SetBounds(620, 538, 110, 28)
+        btn_genlexcel.Text = "Generate" : btn_genlexcel.SetBounds(740, 538, 110, 28)
+        ' In front once shown: controls whose windows exist before they are added stack above the others.
+        AddHandler Shown, Sub() Array.ForEach(New Control() {TabControlInfo, DB_Save, btn_genlexcel}, Sub(c) c.BringToFront())
     End Sub
     Private Function ControlNamed(ByVal name As String) As Control
         Dim p = Me.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)

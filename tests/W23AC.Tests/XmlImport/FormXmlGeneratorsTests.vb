@@ -117,7 +117,7 @@ Namespace XmlImport
             agm.Value = New Date(year + 1, 9, 20)
             Field(Of DateTimePicker)(frm, "dt_frmDueDateAGM").Checked = True
             Field(Of DateTimePicker)(frm, "dtp_dated").Checked = True
-            Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "500000"
+            Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "50"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(800)
             Assert.Contains("Record saved successfully.", m_Messages)
@@ -127,7 +127,7 @@ Namespace XmlImport
             again.SendOption("FORM66")
             again.Show()
             Pump()
-            Assert.Equal("500000", Field(Of TextBox)(again, "txt_frmAuthCapital").Text)
+            Assert.Equal("50", Field(Of TextBox)(again, "txt_frmAuthCapital").Text)
             Assert.Equal(New Date(year + 1, 9, 20), Field(Of DateTimePicker)(again, "dt_frmAGMDate").Value.Date)
             Assert.Equal("R Shah", Field(Of ComboBox)(again, "cmb_signdby").Text.Trim)
             again.Close()
@@ -139,7 +139,7 @@ Namespace XmlImport
             Assert.Equal((year + 1) & "-09-20", xml.Element("AGMDATE").Value)
             Assert.Equal(year & "-04-01", xml.Element("FINSTARTDATE").Value)
             Assert.Equal("YES", xml.Element("QQQQG").Value)
-            Assert.Equal("500000", xml.Element("AUTHCAPDIR").Value)
+            Assert.Equal("50", xml.Element("AUTHCAPDIR").Value)
         End Sub
 
         <Fact>
