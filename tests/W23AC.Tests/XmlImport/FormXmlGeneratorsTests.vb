@@ -99,6 +99,12 @@ Namespace XmlImport
             frm.Show()
             Pump()
             Dim year As Integer = Global.Brasatia.W23ACLib.fnGetCurrentYear()
+            For Each name In {"dt_finyearPeriodFRom", "dt_finyearPeriodTo", "dt_frmAGMDate", "txt_frmAuthCapital", "cmb_signdby", "dtp_dated", "btn_Save", "Button1"}
+                XmlJobsTests.AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            ' The signatory list holds the company's auditor, the first chosen.
+            Assert.Equal("R Shah", Field(Of ComboBox)(frm, "cmb_signdby").Text.Trim)
+            Assert.Equal("", Field(Of TextBox)(frm, "txt_frmAuthCapital").Text)
             Dim fromDate = Field(Of DateTimePicker)(frm, "dt_finyearPeriodFRom")
             fromDate.Checked = True
             fromDate.Value = New Date(year, 4, 1)
@@ -111,10 +117,20 @@ Namespace XmlImport
             agm.Value = New Date(year + 1, 9, 20)
             Field(Of DateTimePicker)(frm, "dt_frmDueDateAGM").Checked = True
             Field(Of DateTimePicker)(frm, "dtp_dated").Checked = True
-            Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "500000"
+            Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "50"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(800)
             Assert.Contains("Record saved successfully.", m_Messages)
+            ' Reopened, the screen shows what was saved.
+            Dim again As New frm_FORM66
+            m_UnderTest.Add(again)
+            again.SendOption("FORM66")
+            again.Show()
+            Pump()
+            Assert.Equal("50", Field(Of TextBox)(again, "txt_frmAuthCapital").Text)
+            Assert.Equal(New Date(year + 1, 9, 20), Field(Of DateTimePicker)(again, "dt_frmAGMDate").Value.Date)
+            Assert.Equal("R Shah", Field(Of ComboBox)(again, "cmb_signdby").Text.Trim)
+            again.Close()
             Dim made = Written(Application.StartupPath, "Temp*.xml", Sub() Field(Of Button)(frm, "Button1").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
@@ -123,7 +139,7 @@ Namespace XmlImport
             Assert.Equal((year + 1) & "-09-20", xml.Element("AGMDATE").Value)
             Assert.Equal(year & "-04-01", xml.Element("FINSTARTDATE").Value)
             Assert.Equal("YES", xml.Element("QQQQG").Value)
-            Assert.Equal("500000", xml.Element("AUTHCAPDIR").Value)
+            Assert.Equal("50", xml.Element("AUTHCAPDIR").Value)
         End Sub
 
         <Fact>
@@ -137,18 +153,38 @@ Namespace XmlImport
             Field(Of TextBox)(capital, "txtShare_Capital_Total_D3").Text = "500000"
             Field(Of Button)(capital, "BtnSave").PerformClick()
             Pump(800)
-            ' As M6:298 opens the screen; its Generate (Gen_btnApprove) runs the writer for the year it was opened for.
+            Exec("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')")
+            ' As M6:298 opens the screen: the entries its save checks, then its save, then Generate.
             Dim frm As New frm_XMLGen20B
             m_UnderTest.Add(frm)
             frm.SendOption("AOC1")
             frm.Show()
             Pump()
-            Dim year As Integer = CInt(frm.GetType().GetField("F_Year", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))
-            Dim writer As New cls_Generatexml_Form20B(year)
-            Assert.True(writer.Validate())
-            Dim file As String = Path.Combine(m_Folder, "f20B.xml")
-            writer.GenerateXml(file)
+            For Each name In {"CBasic_directors_confirmation", "TXBasic_name_of_director_person_authorized", "TX_NumShare_Sub", "DG_Basic_Info", "DB_Save", "btn_genlexcel"}
+                XmlJobsTests.AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            Field(Of CheckBox)(frm, "CBasic_directors_confirmation").Checked = True
+            Field(Of TextBox)(frm, "TXBasic_name_of_director_person_authorized").Text = "Asha Rao"
+            Field(Of TextBox)(frm, "TX_NumShare_Sub").Text = "1000"
+            Dim approved = Field(Of DateTimePicker)(frm, "DTBasic_report_approved_on").Value.Date
+            Dim director = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(0)
+            Assert.Equal("Asha Rao", director.Cells(8).Value)
+            director.Cells(0).Value = True
+            director.Cells(3).Value = approved
+            director.Cells(5).Value = "100"
+            Field(Of TextBox)(frm, "TXDir34_number_of_fully_paid_bonus_share").Text = "0"
+            Field(Of CheckBox)(frm, "CBDir35").Checked = True
+            Field(Of TextBox)(frm, "CBDir36").Text = "Asha Rao"
+            Field(Of TextBox)(frm, "CBDir37").Text = "None"
+            Field(Of Button)(frm, "DB_Save").PerformClick()
+            Pump(800)
+            Assert.True(m_Messages.Contains("Record saved successfully."), String.Join("|", m_Messages))
+            Assert.Equal("Asha Rao", XmlJobsTests.Rows("SELECT Data FROM A20AC_GENM WHERE Elementname = 'Basic_name_of_director_person_authorized'").Rows(0)(0))
+            Dim made = Written(Application.StartupPath, "*_f20B.pdf", Sub() Field(Of Button)(frm, "btn_genlexcel").PerformClick())
+            Assert.True(made.Count = 1, String.Join("|", m_Messages))
+            Dim file As String = made(0)
             Dim xml = Global.System.Xml.Linq.XDocument.Load(file).Root.Element("Form20B")
+            IO.File.Delete(file)
             Assert.Equal("U12345MH2010PTC123456", xml.Element("CIN").Value)
             Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
             Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)
@@ -172,6 +208,7 @@ Namespace XmlImport
             frm.SendOption("Equity Capital")
             frm.Show()
             Pump()
+            XmlJobsTests.AssertPlaced(Field(Of Button)(frm, "cmd_Generate"))
             Dim made = Written(Path.Combine(Application.StartupPath, "Layout"), "*.xml", Sub() Field(Of Button)(frm, "cmd_Generate").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root

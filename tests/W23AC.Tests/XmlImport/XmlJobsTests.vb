@@ -82,7 +82,7 @@ Namespace XmlImport
             Return cmd
         End Function
 
-        Private Shared Function Rows(ByVal sql As String) As DataTable
+        Friend Shared Function Rows(ByVal sql As String) As DataTable
             ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, "XmlJobsTests")
             Dim con As New ConClass("XmlJobsTests")
             Assert.True(con.Open())
@@ -139,19 +139,35 @@ Namespace XmlImport
             Dim main As New MdiMain
             m_UnderTest.Add(main)
             gg_MdiMain = main
-            Dim frm As New frm_GenerateXML23ACA
-            m_UnderTest.Add(frm)
-            frm.SendOption()
-            frm.Show()
-            Pump()
+            Dim open = Function() As frm_GenerateXML23ACA
+                           Dim f As New frm_GenerateXML23ACA
+                           m_UnderTest.Add(f)
+                           f.SendOption()
+                           f.Show()
+                           Pump()
+                           Return f
+                       End Function
+            Dim frm = open()
+            For Each name In {"gdv_23ACA", "btn_Save", "btn_gen_PDF"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
             Dim grid = Field(Of DataGridView)(frm, "gdv_23ACA")
             Dim r As Integer = grid.Rows.Add()
             grid.Rows(r).Cells(0).Value = "8471"
-            grid.Rows(r).Cells(2).Value = "1500"
+            grid.Rows(r).Cells(2).Value = "1200"
             grid.Rows(r).Cells(3).Value = "84713010"
             grid.Rows(r).Cells(5).Value = "100"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(500)
+            frm.Close()
+            ' Reopened, the grid shows the saved row, and an edit to it updates that row.
+            frm = open()
+            grid = Field(Of DataGridView)(frm, "gdv_23ACA")
+            Assert.Equal("1200", CStr(grid.Rows(0).Cells(2).Value))
+            grid.Rows(0).Cells(2).Value = "1500"
+            Field(Of Button)(frm, "btn_Save").PerformClick()
+            Pump(500)
+            Assert.Equal(1500.0, CDbl(Rows("SELECT Turnover_Pro_service_Cat FROM GenXML23ACA").Rows.Cast(Of DataRow).Single()(0)))
             Dim folder As String = Path.Combine(Application.StartupPath, "Excel_Files")
             Directory.CreateDirectory(folder)
             Dim before = Directory.GetFiles(folder)
@@ -306,21 +322,41 @@ Namespace XmlImport
             Assert.Contains("frm_XMLGen20B", opened)
         End Sub
 
+        ' A control a user reaches: shown, with a size, inside its container's client area.
+        Friend Shared Sub AssertPlaced(ByVal c As Control)
+            Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0 AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString())
+        End Sub
+
         <Fact>
-        Public Sub FormAOC4SavesItsAnswersForTheYear()
-            Dim frm As New formAOC4
-            m_UnderTest.Add(frm)
-            frm.SendOption()
-            frm.Show()
+        Public Sub FormAOC4SavesItsAnswersForTheYearAndReloadsThem()
+            Dim open = Function() As formAOC4
+                           Dim f As New formAOC4
+                           m_UnderTest.Add(f)
+                           f.SendOption()
+                           f.Show()
+                           Pump(800)
+                           Return f
+                       End Function
+            Dim frm = open()
+            Dim ctl = Function(f As Form, name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Control)
+            For Each name In {"TextBox1", "TextBox2", "btnSave"}
+                AssertPlaced(ctl(frm, name))
+            Next
+            ctl(frm, "TextBox1").Text = "CSR committee formed"
+            ctl(frm, "TextBox2").Text = "Education"
+            DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
-            ' The answer boxes the save reads (made with the form).
-            Dim ctl = Function(name As String) DirectCast(GetType(formAOC4).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
-            ctl("TextBox1").Text = "CSR committee formed"
-            ctl("TextBox2").Text = "Education"
-            DirectCast(ctl("btnSave"), Button).PerformClick()
+            ' An edit to a saved answer updates its row.
+            ctl(frm, "TextBox2").Text = "Health"
+            DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
-            Dim saved = Rows("SELECT DataInput FROM Form_AOC4")
-            Assert.True(saved.Rows.Cast(Of DataRow).Any(Function(r) CStr(r(0)) = "CSR committee formed"), String.Join("|", m_Messages))
+            frm.Close()
+            Dim again = open()
+            Assert.Equal("CSR committee formed", ctl(again, "TextBox1").Text)
+            Assert.Equal("Health", ctl(again, "TextBox2").Text)
+            Dim saved = Rows("SELECT DataInput FROM Form_AOC4 WHERE DataInput IN ('CSR committee formed', 'Education', 'Health')")
+            Assert.True(saved.Rows.Count = 2, String.Join("|", m_Messages))
+            Assert.Contains("Form AOC-4 details saved successfully.", m_Messages)
         End Sub
 
         <Fact>
