@@ -68,8 +68,9 @@ Partial Class frm_Form18
     End Class
     Private Sub GetMonth(ByVal p1 As Object)
     End Sub
-    Private Function IsFormValid() As Object
-        Return Nothing
+    ' The save button's check is the form's check of its entries.
+    Private Function IsFormValid() As Boolean
+        Return aaqq()
     End Function
     Private Lg_cf2 As Object
     ''' <summary>A stored id or code as a number; Nothing, DBNull and empty text give 0.</summary>
@@ -101,14 +102,14 @@ Partial Class frm_Form18
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
         Return CStr(value)
     End Function
-    Private cb5301130 As Object
+    Friend WithEvents cb5301130 As New ComboBox
     Friend WithEvents cbo4001120 As New ComboBox
     Friend WithEvents cbo430111737 As New ComboBox
     Friend WithEvents cbo4301125 As New ComboBox
     Friend WithEvents cbo4301171 As New ComboBox
     Friend WithEvents cbo4301180 As New ComboBox
     Friend WithEvents cbo4301232138 As New ComboBox
-    Private cboreg00124 As Object
+    Friend WithEvents cboreg00124 As New ComboBox
     Private d_lab_cod As String = ""
     Private d_lab_txt As String = ""
     Private d_lab_value As String = ""
@@ -170,8 +171,9 @@ Partial Class frm_Form18
     Friend WithEvents rb_249 As New RadioButton
     Friend WithEvents rb_250 As New RadioButton
     Friend WithEvents rb_251 As New RadioButton
-    Private rbt4301 As Object
-    Private rbt5301 As Object
+    ' The check's new/existing pair is the form's New/Existing choice, which Generate reads too.
+    Private rbt4301 As RadioButton
+    Private rbt5301 As RadioButton
     Private Sub setLastDisplayData()
     End Sub
     Private Const si_int As Integer = 1
@@ -297,5 +299,70 @@ Partial Class frm_Form18
     ' The save button's SaveData is the save routine hqe.
     Private Sub SaveData()
         hqe()
+    End Sub
+End Class
+Partial Class frm_Form18
+    ' The designer places nothing. The answers the save (hqe) stages and its reload (hqh) shows sit a row
+    ' each beside the label that carries their element name, on the first page of the tab control the
+    ' check (aaqq) turns to; the boxes the check reads, each beside its name, on the second; New/Existing,
+    ' Save, Generate and Close above them.
+    Private Sub PlaceForm18()
+        rbt4301 = rad_new : rbt5301 = rad_exis
+        Dim host As New Panel With {.Dock = DockStyle.Fill}
+        Dim bar As New Panel With {.Dock = DockStyle.Top, .Height = 36}
+        rad_new.Text = "New" : rad_exis.Text = "Existing" : btn_Save.Text = "Save" : btn_Generate.Text = "Generate" : Btn_Exit.Text = "Close"
+        Dim x As Integer = 10
+        For Each c As Control In New Control() {rad_new, rad_exis, btn_Save, btn_Generate, Btn_Exit}
+            c.SetBounds(x, 6, 90, 24) : bar.Controls.Add(c) : x += 100
+        Next
+        tb_ف.Dock = DockStyle.Fill
+        tb_ف.TabPages.AddRange(New TabPage() {tp_Form18_1, tp_Form18_2})
+        tp_Form18_1.Text = "INC-22" : tp_Form18_2.Text = "Checks"
+        tp_Form18_1.AutoScroll = True : tp_Form18_2.AutoScroll = True
+        host.Controls.Add(tb_ف) : host.Controls.Add(bar)
+        Controls.Add(host) : host.BringToFront()
+        Dim answers()() As Control = {New Control() {lb_006, dtp_006}, New Control() {lb_007, dtp_007}, New Control() {lb_008, dtp_008},
+            New Control() {lb_009_1, rb_009_1, rb_010}, New Control() {lb_057, rb_057, rb_058, rb_059, rb_060}, New Control() {lb_248, rb_248, rb_249, rb_250},
+            New Control() {lb_010, cmb_010}, New Control() {lb_011, cmb_011}, New Control() {lb_012, cmb_012}, New Control() {lb_013, cmb_013},
+            New Control() {lb_014, cmb_014}, New Control() {lb_015, cmb_015}, New Control() {lb_016, cmb_016}, New Control() {lb_017, cmb_017}}
+        Dim labels() As Label = {lb_018, lb_019, lb_020, lb_021, lb_022, lb_023, lb_024, lb_025, lb_026, lb_027, lb_028, lb_029, lb_030, lb_031, lb_032, lb_033}
+        Dim boxes() As TextBox = {txt_018, txt_019, txt_020, txt_021, txt_022, txt_023, txt_024, txt_025, txt_026, txt_027, txt_028, txt_029, txt_030, txt_031, txt_032, txt_033}
+        Dim rows As New List(Of Control())(answers)
+        For i As Integer = 0 To labels.Length - 1
+            rows.Add(New Control() {labels(i), boxes(i)})
+        Next
+        For i As Integer = 0 To rows.Count - 1
+            rows(i)(0).Text = CStr(rows(i)(0).Tag)
+            For j As Integer = 1 To rows(i).Length - 1
+                If rows(i).Length > 2 Then rows(i)(j).Text = CStr(j)
+            Next
+            PlaceForm18Row(tp_Form18_1, i, rows(i))
+        Next
+        Dim checks() As Control = {txt4301111, txt4301140, txt4301122, cbo4301125, cbo4301171, cbo4301180, txt4301185, txtreg00102, txtreg00102a, txtreg00102b,
+            txtreg00119, txtreg00121, txtreg00120, cboreg00124, txtreg00141, rb400814, cbo4001120, cbo4301232138, txt5301141, txt5301142, rb400811, txt4301110,
+            rb400826, cb5301130, cbo430111737, rb400702, rb400804}
+        Dim names() As String = ("txt4301111 txt4301140 txt4301122 cbo4301125 cbo4301171 cbo4301180 txt4301185 txtreg00102 txtreg00102a txtreg00102b " &
+            "txtreg00119 txtreg00121 txtreg00120 cboreg00124 txtreg00141 rb400814 cbo4001120 cbo4301232138 txt5301141 txt5301142 rb400811 txt4301110 " &
+            "rb400826 cb5301130 cbo430111737 rb400702 rb400804").Split(" "c)
+        For i As Integer = 0 To checks.Length - 1
+            Dim row As New List(Of Control) From {New Label With {.Text = names(i)}, checks(i)}
+            ' The two choice groups share a row each.
+            If checks(i) Is rb400702 Then row.AddRange({rb400704, rb400706, rb400708})
+            If checks(i) Is rb400804 Then row.AddRange({rb400806, rb400808, rb400810, rb400812})
+            For j As Integer = 1 To row.Count - 1
+                If TypeOf row(j) Is RadioButton Then row(j).Text = If(row.Count > 2, CStr(j), "Yes")
+            Next
+            PlaceForm18Row(tp_Form18_2, i, row.ToArray())
+        Next
+    End Sub
+    Private Sub PlaceForm18Row(ByVal page As Control, ByVal i As Integer, ByVal row() As Control)
+        Dim cell As New Panel
+        cell.SetBounds(10 + (i Mod 2) * 600, 8 + (i \ 2) * 30, 590, 28)
+        row(0).SetBounds(0, 4, 130, 20)
+        For j As Integer = 1 To row.Length - 1
+            If row.Length = 2 Then row(j).SetBounds(135, 2, 300, 22) Else row(j).SetBounds(135 + (j - 1) * 90, 2, 88, 22)
+        Next
+        cell.Controls.AddRange(row)
+        page.Controls.Add(cell)
     End Sub
 End Class

@@ -603,8 +603,8 @@ Partial Class frm_Form18
         Me.Controls.Add(Me.btn_Generate)
         Me.btn_help = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_help)
-        Me.tlcal00101 = New System.Windows.Forms.TabControl()
-        Me.Controls.Add(Me.tlcal00101)
+        ' The tab control the check (aaqq) turns to is the form's own.
+        Me.tlcal00101 = Me.tb_ف
         Me.txtPinCode = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtPinCode)
         Me.RdbRoc = New WebControl.WebRadioButton()
@@ -701,6 +701,7 @@ Partial Class frm_Form18
         Me.Controls.Add(Me.dtp_latestyear)
         Me.cmb_New_Reptype = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmb_New_Reptype)
+        PlaceForm18()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tlcal00101 As System.Windows.Forms.TabControl
