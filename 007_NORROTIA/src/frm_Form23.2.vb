@@ -2115,6 +2115,7 @@ Partial Public Class frm_Form23
         Me.Controls.Add(Me.lvw_LiquidatorChar)
         Me.txt_IndCodeDesc = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txt_IndCodeDesc)
+        PlaceForm23()
         Me.ResumeLayout(False)
 
     End Sub

@@ -157,3 +157,47 @@ Partial Public Class frm_Form23
         Public Shared frmAcctType As frm_AccountType
     End Class
 End Class
+Partial Public Class frm_Form23
+    ' The boxes the save (atv) reads and the load (LoadForm23) fills sit on the pages of the tab
+    ' control that the check (aapd) turns to for them, each beside the name of the column it is saved
+    ' in; the boxes no check names go with their neighbours. Save, Generate and Close above.
+    Private Sub PlaceForm23()
+        Dim host As New Panel With {.Dock = DockStyle.Fill}
+        Dim bar As New Panel With {.Dock = DockStyle.Top, .Height = 36}
+        cmdSave.Text = "Save" : btn_GenerateForm23.Text = "Generate" : cmdClose1.Text = "Close"
+        Dim x As Integer = 10
+        For Each c As Control In New Control() {cmdSave, btn_GenerateForm23, cmdClose1}
+            c.SetBounds(x, 6, 90, 24) : bar.Controls.Add(c) : x += 100
+        Next
+        Dim tabs As TabControl = n332078622e9d44ebffd2e1df
+        tabs.Dock = DockStyle.Fill
+        For i As Integer = 0 To tabs.TabPages.Count - 1
+            tabs.TabPages(i).Text = CStr(i + 1)
+        Next
+        host.Controls.Add(tabs) : host.Controls.Add(bar)
+        Controls.Add(host) : host.BringToFront()
+        Dim pages()() As Object = {
+            New Object() {0, n2f0fd1e89b8de1d57292742e, "DataInput1", n83891d7fe85c33e52c8b4e58, "DataInput2", n36a9e7f1c95b82ffb99743e0, "DataInput7", necabcf9456f655b8133caeb0, "DataInput8"},
+            New Object() {1, nc555eab45d08845ae9f10d45, "DataInput6", n76041893ded822cad95e7825, "DataInput9", ne8546cc76760ca144478fd5a, "DataInput10", n60f36778672960a29dea1793, "FlagC1", nabaf3907d9d8ae0f0abff3e5, "FlagC2"},
+            New Object() {2, n4a095b18e3bbcbddb68389e0, "DataInput12", nbd6e29718aa3b7dd0d1df56c, "DataInput13", n730cf5cef8fe9097fe1f450c, "DataInput14", n4e354948009000152409650b, "DataInput15"},
+            New Object() {8, ne707bb0255363ce4af4d59c8, "DataInput16 = 1", nf5ced90fd1be73a76a863237, "DataInput16 = 0", n8655173af1ec080de2dae0c6, "DataInput17", n067dba1d4cb3765f24fcd163, "DataInput18",
+                na8d5dd63fba471ebcb1f3e8f, "DataInput19 = 1", n421dd6c30feb9149b349ae67, "DataInput19 = 0", n556fc67dccaa745d4770d698, "DataInput20"},
+            New Object() {9, ne7cf46a078fed4fafd0b5e3a, "DataInput3", n2b4c342f5433ebe591a1da77, "DataInput4", nca358758f6d27e6cf4527293, "DataInput5", n57a811f1ed181bb2fd2786c1, "DataInput11"}}
+        For Each p As Object() In pages
+            Dim page As TabPage = tabs.TabPages(CInt(p(0)))
+            For i As Integer = 1 To p.Length - 1 Step 2
+                Dim box As Control = CType(p(i), Control)
+                Dim top As Integer = 12 + (i \ 2) * 30
+                If TypeOf box Is CheckBox Then
+                    box.Text = CStr(p(i + 1))
+                    box.SetBounds(10, top, 300, 22)
+                Else
+                    page.Controls.Add(New Label With {.Text = CStr(p(i + 1)), .Bounds = New Rectangle(10, top + 3, 130, 20)})
+                    box.SetBounds(145, top, 300, 22)
+                    If TypeOf box Is DateTimePicker Then CType(box, DateTimePicker).ShowCheckBox = True
+                End If
+                page.Controls.Add(box)
+            Next
+        Next
+    End Sub
+End Class

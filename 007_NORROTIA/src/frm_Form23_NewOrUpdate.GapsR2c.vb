@@ -9,8 +9,8 @@ End Class
 ''' <summary>The columns shown in the list of Form 23 filings.</summary>
 Friend NotInheritable Class Form23
     Public Const FORM_ID_H As String = "FORMNUMBER"
-    ' tblForm23 keeps no creation date; its financial year is the only time it holds.
-    Public Const DATE_CREATE_H As String = "FinYear"
+    ' tblForm23 keeps no creation date: the filing's date (saved beside its place, DataInput4) stands for it.
+    Public Const DATE_CREATE_H As String = "dataInput4"
 End Class
 
 ''' <summary>The key column that edit and delete read back from the hidden list column.</summary>

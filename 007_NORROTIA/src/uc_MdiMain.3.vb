@@ -250,7 +250,7 @@ Partial Public Class uc_MdiMain
 
         Dim objform23 As New Form23_BLL
         Dim dsform23 As DataSet
-        dsform23 = objform23.GetData(CLSCompny.c_CoRegNo, CLSCompny.c_CompId)
+        dsform23 = objform23.GetData(CLSCompny.c_CoRegNo, FinYear)
         If dsform23.Tables(RegTBL.TBL_Form23) IsNot Nothing Then
             If dsform23.Tables(RegTBL.TBL_Form23).Rows.Count > 0 Then
                 Dim form23Up As New frm_Form23_NewOrUpdate()

@@ -35,7 +35,7 @@ Partial Public Class uc_MdiMain
     Private NotInheritable Class RegTBL
         Friend Const [GI_VALUE] As String = ""
         Friend Const [TBL_FB_GeneralInfo] As String = ""
-        Friend Const [TBL_Form23] As String = ""
+        Friend Const [TBL_Form23] As String = "tblForm23"
     End Class
     Private NotInheritable Class QueryString
         Friend Const [DS_COMPANY_MAS_MODE] As String = ""
