@@ -3,10 +3,14 @@
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class frm_FormGNL2_NewOrUpdate
     Friend Function CmpDt(ByVal value As Object, ByVal limit As Object) As Boolean
-        ' True when the value is a date after the limit.
-        If value Is Nothing OrElse IsDBNull(value) OrElse Not IsDate(value) Then Return False
-        Return CDate(value) > CDate(limit)
+        ' True when the value is a date after the limit; the form saves its dates as yyyyMMdd numbers.
+        Dim d As Object = WebControlCS.UtilHelper.CheckDate(value)
+        Return TypeOf d Is Date AndAlso CDate(d) > CDate(limit)
     End Function
+    ' The chooser is owned by the main window, so it stays in front of it.
+    Private Sub OwnedByMain(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If Owner Is Nothing AndAlso mdi_Main IsNot Nothing Then Owner = mdi_Main
+    End Sub
     Friend Function CtoO(ByVal value As Object) As Object
         ' A database value as an object: null becomes Nothing.
         If IsDBNull(value) Then Return Nothing

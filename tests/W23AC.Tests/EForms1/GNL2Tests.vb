@@ -12,6 +12,10 @@ Namespace EForms1
             Dim frm = Opened(Of frm_FormGNL2)()
             Field(Of TextBox)(frm, "tbxCodfisc").Text = "AAACA1234B"
             Field(Of TextBox)(frm, "tbxNomeRap").Text = "Annual return"
+            ' The filing's date, which the chooser lists it by (saved as yyyyMMdd).
+            Dim dated = Field(Of DateTimePicker)(frm, "RadioButton2")
+            dated.Value = New Date(2020, 6, 30)
+            dated.Checked = True
             Field(Of Button)(frm, "__n67586e98fad27da0b9968bc0").PerformClick()
             Pump()
             Dim head = Query("SELECT * FROM Tbl_FormGNL2_2")
@@ -39,6 +43,9 @@ Namespace EForms1
             Pump(1000)
             Dim list = Field(Of ListView)(chooser, "lvw_FormGNL2_2_Data")
             Assert.Equal(1, list.Items.Count)
+            Assert.Equal("30/06/2020", list.Items(0).SubItems(1).Text)
+            ' It is owned by the main window, so it stays in front of it.
+            Assert.Same(Main, chooser.Owner)
             list.Items(0).Selected = True
             Field(Of Button)(chooser, "btn_update").PerformClick()
             Pump(1500)
