@@ -42,6 +42,20 @@ Namespace EForms1
             ' The preview is the affidavit template, made in the folder the screen opens it from.
             Dim viewer = Field(Of Control)(doc, "AxFramerControl1")
             Assert.Contains("AFFIDAVIT OF DIRECTOR", viewer.Controls.OfType(Of RichTextBox)().Single().Text)
+
+            ' The consent letter reads its template's field as label and bookmark parts (the case after
+            ' the first colon, the label and bookmark after the second and third underscores).
+            chk = New Frm_chklistdir
+            m_UnderTest.Add(chk)
+            chk.Show()
+            Field(Of CheckBox)(chk, "Chk_2").Checked = True
+            Field(Of Button)(chk, "btn_print").PerformClick()
+            Pump()
+            Dim consent = Opened(Of frm_constentdir12)()
+            Assert.NotNull(consent)
+            page = Field(Of TabPage)(consent, "TabPage2")
+            Assert.Contains("Director name", page.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+            Assert.Contains("DirectorName;", page.Controls.OfType(Of TextBox)().Select(Function(t) CStr(t.Tag)))
         End Sub
     End Class
 End Namespace
