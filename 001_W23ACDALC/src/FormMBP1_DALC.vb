@@ -274,15 +274,17 @@ Public Class FormMBP1_DALC
 
     End Function
 
-    ' Form 3B's figures (Comp_TEMP: total employees, their remuneration) for a company and year.
-    Public Function GetComp_TEMP(ByVal CompId As Integer, ByVal FYear As Integer) As DataSet
+    ' Form 3B's figures (Comp_TEMP: total employees, their remuneration) for a company and year
+    ' (every year's when none is given).
+    Public Function GetComp_TEMP(ByVal CompId As Integer, Optional ByVal FYear As Integer = 0) As DataSet
         Dim ds As New DataSet
         Dim conn_Ac As New ConClass(strConnection)
         Try
             If conn_Ac.Open = True Then
-                Dim cmd As New OleDbCommand("select * from Comp_TEMP where CompanyId = ? and Fyear = ?")
+                Dim cmd As New OleDbCommand("select * from Comp_TEMP where CompanyId = ? and (Fyear = ? or ? = 0)")
                 cmd.Parameters.Add(New OleDbParameter("CompanyId", CompId))
                 cmd.Parameters.Add(New OleDbParameter("Fyear", FYear))
+                cmd.Parameters.Add(New OleDbParameter("AnyYear", FYear))
                 ds = conn_Ac.GetDataSet(cmd)
                 If ds.Tables.Count > 0 Then ds.Tables(0).TableName = "Comp_TEMP"
             End If

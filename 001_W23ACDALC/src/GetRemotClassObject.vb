@@ -441,6 +441,9 @@ Public Class GetRemotClassObject
         Dim obj As New CompanyMaster
         Companylist_GetCompanyData = obj.GetDataCompany(CompId)
         obj.Dispose()
+        ' The company's figures (Comp_TEMP) go with its data: the INC-1 launcher checks them (checkmand).
+        Dim figures As DataSet = New FormMBP1_DALC(CompId).GetComp_TEMP(CompId)
+        If figures.Tables.Count > 0 Then Companylist_GetCompanyData.Tables.Add(figures.Tables(0).Copy)
     End Function
 #End Region
 #Region "Companylist_GetCompanyDetail"

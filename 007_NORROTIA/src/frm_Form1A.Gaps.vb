@@ -46,15 +46,73 @@ Partial Class frm_Form1A
         Dim details As DataTable = New W23ACBLL.Form1A_BLL().GetData_Form1A(ws_Company_Change_Code, FormType, id).Tables("Form1A")
         If details Is Nothing Then Exit Sub
         Dim saved() As DataRow = details.Select("", "ID")
+        Dim values As New Dictionary(Of Control, String)
         For i As Integer = 0 To Math.Min(fields.Length, saved.Length) - 1
             fields(i).Tag = saved(i)("ID")
             Dim value As String = fn_IsNull(saved(i)("DataInput"))
-            If TypeOf fields(i) Is TextBox Then
+            values(fields(i)) = value
+            If TypeOf fields(i) Is TextBox OrElse TypeOf fields(i) Is ComboBox Then
                 fields(i).Text = value
             ElseIf TypeOf fields(i) Is RadioButton Then
                 CType(fields(i), RadioButton).Checked = (value = "1" OrElse value = "YES")
             End If
         Next
+        ' The second radio of a pair, and the status radios saved by their text, come back too.
+        For Each pair As RadioButton() In {New RadioButton() {rdoField02Yes, rdoField02No}, New RadioButton() {rdoField16A, rdoField16B}, New RadioButton() {rdoField27Yes, rdoField27No}}
+            If values.ContainsKey(pair(0)) AndAlso (values(pair(0)) = "0" OrElse values(pair(0)) = "NO") Then pair(1).Checked = True
+        Next
+        If values.ContainsKey(drpChargeInMCA_Activeinall) Then
+            drpChargeInMCA_Activeinall.Checked = (values(drpChargeInMCA_Activeinall) = "Active in all")
+            drpChargeInMCA_Partiallysatisfied.Checked = (values(drpChargeInMCA_Activeinall) = "Partially satisfied")
+            drpChargeInMCA_Fullysatisfied.Checked = (values(drpChargeInMCA_Activeinall) = "Fully Satisfied")
+        End If
+        If values.ContainsKey(rdoGSMExemption_Notified) Then
+            rdoGSMExemption_Notified.Checked = values(rdoGSMExemption_Notified).StartsWith("Stock Exchange has been notified")
+            rdoGSMExemption_NotNotified.Checked = values(rdoGSMExemption_Notified).StartsWith("SE not notified")
+            rdoGSMExemption_NoInformation.Checked = (values(rdoGSMExemption_Notified) = "No information available")
+        End If
+    End Sub
+    ' The designer gives the form's controls no place, and most fields the save reads (FillForm1AData)
+    ' are made here without one: each row of fields is set beside its label, in the save's order, on
+    ' a scrolling page under the Save, Submit and Close buttons; a label or button without a text shows its name.
+    Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        For Each fi As System.Reflection.FieldInfo In Me.GetType().GetFields(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
+            Dim ctl As Control = TryCast(fi.GetValue(Me), Control)
+            If ctl IsNot Nothing AndAlso ctl.Name = "" Then ctl.Name = fi.Name.TrimStart("_"c)
+        Next
+        Dim rows As Control()() = {New Control() {chk_Save_Form1A, btn_Submit_XBRL, btn_Close}, New Control() {lblField01, dtpField01},
+            New Control() {lblField02, rdoField02Yes, rdoField02No}, New Control() {lblField03, inpField03},
+            New Control() {lblChargeInMCA, drpChargeInMCA_Activeinall, drpChargeInMCA_Partiallysatisfied, drpChargeInMCA_Memorandumofsatisfactiononly, drpChargeInMCA_Fullysatisfied},
+            New Control() {lblGSMExemption, rdoGSMExemption_Notified, rdoGSMExemption_NotNotified, rdoGSMExemption_NoInformation},
+            New Control() {lblField06, cmbField06}, New Control() {lblField07, cmbField07}, New Control() {lblField08, cmbField08},
+            New Control() {lblField09, inpField09}, New Control() {lblField10, txtField10}, New Control() {lblField11, txtField11},
+            New Control() {lblField12, rdoField12}, New Control() {lblField13, rdoField13}, New Control() {lblField14, rdoField14},
+            New Control() {lblField15, rdoField15}, New Control() {lblField16, rdoField16A, rdoField16B},
+            New Control() {lblField17, txtField17A, txtField17B, txtField17C}, New Control() {lblField18, txtField18A, txtField18B, txtField18C},
+            New Control() {lblField19, txtField19A, txtField19B, txtField19C}, New Control() {lblField20, txtField20A, txtField20B, txtField20C},
+            New Control() {lblField21, txtField21A, txtField21B, txtField21C}, New Control() {lblField22, txtField22A, txtField22B, txtField22C},
+            New Control() {lblField23, rdoField23}, New Control() {lblField24, cmbField24}, New Control() {lblField25, rdoField25},
+            New Control() {lblField26, rdoField26}, New Control() {lblField27, rdoField27Yes, rdoField27No},
+            New Control() {lblField28, txtField28}, New Control() {lblField29, txtField29}, New Control() {lblField30, txtField30},
+            New Control() {lblField31, txtField31}, New Control() {lblField32, txtField32}, New Control() {lblField33, txtField33},
+            New Control() {lblField34, rdoField34}, New Control() {lblField35, rdoField35}, New Control() {lblField36, rdoField36},
+            New Control() {lblField37, rdoField37}, New Control() {lblField38, rdoField38}, New Control() {lblField39, rdoField39},
+            New Control() {lblField40, rdoField40}, New Control() {lblField41, cmbField41}, New Control() {lblField42, inpField42}}
+        Dim page As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+        ' The save runs each time its box is pressed, shown as a button.
+        chk_Save_Form1A.Appearance = Appearance.Button
+        For Each row As Control() In rows
+            Dim line As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(2)}
+            For Each c As Control In row
+                If c.Text = "" AndAlso (TypeOf c Is Label OrElse TypeOf c Is ButtonBase) Then c.Text = c.Name
+                If TypeOf c Is Label Then c.Width = 160 Else If TypeOf c Is ButtonBase Then c.AutoSize = True Else c.Width = 150
+                line.Controls.Add(c)
+            Next
+            page.Controls.Add(line)
+        Next
+        Me.Controls.Add(page)
+        page.BringToFront()
+        Me.Size = New Size(1150, 750)
     End Sub
     Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

@@ -127,7 +127,7 @@ Partial Class frm_Form1A
     Friend WithEvents rd_Address_New As System.Windows.Forms.RadioButton
     Friend WithEvents rd_AddressFromPICC As System.Windows.Forms.RadioButton
     Friend WithEvents btn_Submit_XBRL As System.Windows.Forms.Button
-    Friend WithEvents chk_Save_Form1A As WebControl.WebRadioButton
+    Friend WithEvents chk_Save_Form1A As WebControl.WebCheckBox
     Friend WithEvents cmbField41 As WebControl.WebCombo
     Friend WithEvents rdoField34 As WebControl.WebRadioButton
     Friend WithEvents btnDirectors As System.Windows.Forms.Button
@@ -999,7 +999,7 @@ Partial Class frm_Form1A
         Me.Controls.Add(Me.rd_AddressFromPICC)
         Me.btn_Submit_XBRL = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_Submit_XBRL)
-        Me.chk_Save_Form1A = New WebControl.WebRadioButton()
+        Me.chk_Save_Form1A = New WebControl.WebCheckBox()
         Me.Controls.Add(Me.chk_Save_Form1A)
         Me.cmbField41 = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbField41)

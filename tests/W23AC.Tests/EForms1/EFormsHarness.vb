@@ -92,6 +92,27 @@ Namespace EForms1
             Throw New MissingMemberException(name)
         End Function
 
+        ''' <summary>A user's click (its OnClick) on a control placed inside the form.</summary>
+        Protected Shared Sub Press(ByVal c As Control)
+            AssertPlaced(c)
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Pump()
+        End Sub
+
+        ''' <summary>The control is shown with a size and lies, through each container, inside the form (a scrolling page by its whole area).</summary>
+        Protected Shared Function AssertPlaced(Of T As Control)(ByVal c As T) As T
+            Assert.True(c.Width > 0 AndAlso c.Height > 0 AndAlso c.Visible, c.Name & " has no size")
+            Dim part As Control = c
+            While Not TypeOf part Is Form
+                Assert.NotNull(part.Parent)
+                Dim page = TryCast(part.Parent, ScrollableControl)
+                Dim area = If(page IsNot Nothing AndAlso page.AutoScroll, page.DisplayRectangle, part.Parent.ClientRectangle)
+                Assert.True(area.Contains(part.Bounds), part.Name & " lies outside " & part.Parent.Name)
+                part = part.Parent
+            End While
+            Return c
+        End Function
+
         ''' <summary>Rows of the company's database, read through the data layer's own connection.</summary>
         Protected Function Query(ByVal sql As String) As DataTable
             Dim dalc As New FormGNL2_DALC(1)

@@ -18,18 +18,16 @@ Namespace EForms1
             ' The E-forms panel's INC-1 launcher (U3) opens a blank form when none is saved.
             CompanyMasterClick()
             Dim frm = Opened(Of frm_Form1A)()
-            Field(Of TextBox)(frm, "txtField17A").Text = "Acme Private Limited"
-            Field(Of TextBox)(frm, "txtField33").Text = "Mumbai"
-            Field(Of DateTimePicker)(frm, "dtpField01").Checked = True
-            Field(Of DateTimePicker)(frm, "dtpField01").Value = New Date(2020, 4, 1)
-            Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = True
-            Pump()
+            AssertPlaced(Field(Of TextBox)(frm, "txtField17A")).Text = "Acme Private Limited"
+            AssertPlaced(Field(Of TextBox)(frm, "txtField33")).Text = "Mumbai"
+            AssertPlaced(Field(Of DateTimePicker)(frm, "dtpField01")).Value = New Date(2020, 4, 1)
+            Press(Field(Of RadioButton)(frm, "rdoGSMExemption_NoInformation"))
+            Press(Field(Of CheckBox)(frm, "chk_Save_Form1A"))
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Dim details = Query("SELECT * FROM Form1A").Rows.Count
             ' Saved again on the same screen: the filing is updated.
             Field(Of TextBox)(frm, "txtField33").Text = "Thane"
-            Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = False
-            Pump()
+            Press(Field(Of CheckBox)(frm, "chk_Save_Form1A"))
             Assert.Equal("Thane", Query("SELECT * FROM tblForm1A").Rows(0)("DataInput2"))
             Assert.Equal(details, Query("SELECT * FROM Form1A").Rows.Count)
             frm.Close()
@@ -42,18 +40,17 @@ Namespace EForms1
             Dim list = Field(Of ListView)(chooser, "lvw_Form1A_2_Data")
             Assert.Equal(1, list.Items.Count)
             list.Items(0).Selected = True
-            Field(Of Button)(chooser, "btn_update").PerformClick()
-            Pump()
+            Press(Field(Of Button)(chooser, "btn_update"))
             Dim again = Opened(Of frm_Form1A)()
             Assert.NotSame(frm, again)
             Assert.Equal("Acme Private Limited", Field(Of TextBox)(again, "txtField17A").Text)
             Assert.Equal("Thane", Field(Of TextBox)(again, "txtField33").Text)
             Assert.Equal(New Date(2020, 4, 1), Field(Of DateTimePicker)(again, "dtpField01").Value.Date)
+            Assert.True(AssertPlaced(Field(Of RadioButton)(again, "rdoGSMExemption_NoInformation")).Checked)
 
             ' A second save updates the filing rather than adding one, and it stays in the list.
             Field(Of TextBox)(again, "txtField33").Text = "Pune"
-            Field(Of RadioButton)(again, "chk_Save_Form1A").Checked = True
-            Pump()
+            Press(Field(Of CheckBox)(again, "chk_Save_Form1A"))
             Dim head = Query("SELECT * FROM tblForm1A")
             Assert.Equal(1, head.Rows.Count)
             Assert.Equal("Pune", head.Rows(0)("DataInput2"))

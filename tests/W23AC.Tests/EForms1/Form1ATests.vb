@@ -8,28 +8,30 @@ Namespace EForms1
 
         <Fact>
         Public Sub Form1ASavesForTheCompanyAndASecondSaveUpdates()
-            ' A blank INC-1, as the launcher opens it when none is saved (U3 Company_Master_Click).
-            Dim frm As New frm_Form1A
-            m_UnderTest.Add(frm)
-            frm.Sendoption("", True)
-            frm.MdiParent = Main
-            frm.Show()
-            Pump()
-            Field(Of TextBox)(frm, "txtField17A").Text = "Acme Private Limited"
-            Field(Of TextBox)(frm, "txtField33").Text = "Mumbai"
-            ' The form's own save (chk_Save_Form1A runs it; the submit button first runs the check).
-            Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = True
-            Pump()
+            ' The E-Forms menu's INC-1 launcher (M7 CompanyMst) passes its company check and opens a blank form.
+            Launch(Main, "CompanyMst")
+            Dim frm = Opened(Of frm_Form1A)()
+            Assert.NotNull(frm)
+            Dim save = Field(Of CheckBox)(frm, "chk_Save_Form1A")
+            Press(save)
+            Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
+            AssertPlaced(Field(Of TextBox)(frm, "txtField17A")).Text = "Acme Private Limited"
+            AssertPlaced(Field(Of TextBox)(frm, "txtField33")).Text = "Mumbai"
+            AssertPlaced(Field(Of ComboBox)(frm, "cmbField06")).Text = "Listed"
+            Press(Field(Of RadioButton)(frm, "rdoField02No"))
+            Press(save)
             Dim head = Query("SELECT * FROM tblForm1A")
             Assert.Equal(1, head.Rows.Count)
             Assert.Equal("Acme Private Limited", head.Rows(0)("DataInput1"))
             Assert.Equal(CDbl(Year), CDbl(head.Rows(0)("FlagN1")))
-            ' Every field staged is a detail row of the filing, not only the first.
-            Dim rows = Query("SELECT * FROM Form1A").Rows
+            ' Every field staged is a detail row of the filing, in the save's order.
+            Dim rows = Query("SELECT * FROM Form1A ORDER BY ID").Rows
             Assert.True(rows.Count > 50)
+            Assert.Equal("0", rows(1)("DataInput").ToString)
             Assert.Contains(rows.Cast(Of DataRow), Function(r) r("DataInput").ToString = "Mumbai")
-            Field(Of RadioButton)(frm, "chk_Save_Form1A").Checked = False
-            Pump()
+            Assert.Contains(rows.Cast(Of DataRow), Function(r) r("DataInput").ToString = "Listed")
+            ' The next press saves again and updates the same rows.
+            Press(save)
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Assert.Equal(rows.Count, Query("SELECT * FROM Form1A").Rows.Count)
         End Sub
