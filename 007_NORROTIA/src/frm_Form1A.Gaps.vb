@@ -73,13 +73,9 @@ Partial Class frm_Form1A
         End If
     End Sub
     ' The designer gives the form's controls no place, and most fields the save reads (FillForm1AData)
-    ' are made here without one: each row of fields is set beside its label, in the save's order, on
-    ' a scrolling page under the Save, Submit and Close buttons; a label or button without a text shows its name.
+    ' are made here without one: each row of fields is set beside its label, in the save's order,
+    ' under the Save (a box shown as a button, so each press saves), Submit and Close buttons.
     Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        For Each fi As System.Reflection.FieldInfo In Me.GetType().GetFields(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)
-            Dim ctl As Control = TryCast(fi.GetValue(Me), Control)
-            If ctl IsNot Nothing AndAlso ctl.Name = "" Then ctl.Name = fi.Name.TrimStart("_"c)
-        Next
         Dim rows As Control()() = {New Control() {chk_Save_Form1A, btn_Submit_XBRL, btn_Close}, New Control() {lblField01, dtpField01},
             New Control() {lblField02, rdoField02Yes, rdoField02No}, New Control() {lblField03, inpField03},
             New Control() {lblChargeInMCA, drpChargeInMCA_Activeinall, drpChargeInMCA_Partiallysatisfied, drpChargeInMCA_Memorandumofsatisfactiononly, drpChargeInMCA_Fullysatisfied},
@@ -98,21 +94,8 @@ Partial Class frm_Form1A
             New Control() {lblField34, rdoField34}, New Control() {lblField35, rdoField35}, New Control() {lblField36, rdoField36},
             New Control() {lblField37, rdoField37}, New Control() {lblField38, rdoField38}, New Control() {lblField39, rdoField39},
             New Control() {lblField40, rdoField40}, New Control() {lblField41, cmbField41}, New Control() {lblField42, inpField42}}
-        Dim page As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
-        ' The save runs each time its box is pressed, shown as a button.
         chk_Save_Form1A.Appearance = Appearance.Button
-        For Each row As Control() In rows
-            Dim line As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(2)}
-            For Each c As Control In row
-                If c.Text = "" AndAlso (TypeOf c Is Label OrElse TypeOf c Is ButtonBase) Then c.Text = c.Name
-                If TypeOf c Is Label Then c.Width = 160 Else If TypeOf c Is ButtonBase Then c.AutoSize = True Else c.Width = 150
-                line.Controls.Add(c)
-            Next
-            page.Controls.Add(line)
-        Next
-        Me.Controls.Add(page)
-        page.BringToFront()
-        Me.Size = New Size(1150, 750)
+        WebUtil.PlaceRows(Me, rows)
     End Sub
     Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

@@ -30,8 +30,7 @@ Partial Public Class frm_Form2
     Private etData As BrasatiaException.BrasatiaException
 
     ''' <summary>
-    ''' Result of Insert. Zero or more means success and is passed on to MoveForm; a negative value
-    ''' means failure.
+    ''' Result of Insert: the saved record's ID, passed on to MoveForm; 0 means nothing was saved.
     ''' </summary>
     Private intRslt As Integer
     Private arlNewSht As ArrayList
@@ -47,7 +46,8 @@ Partial Public Class frm_Form2
 #Region "Functions and Procedures"
 
 #Region "SAVE DATA"
-    Private Sub ClickSaveButton() Handles txtGroupB1.TextChanged, txtGroupA1.TextChanged
+    ' Runs from the Save button (btnForm2Save); typing into a box does not save.
+    Private Sub ClickSaveButton()
         ' The window is shown and DoEvents is called so it paints before the blocking staging and
         ' insert work starts.
         mFormWait = New frm_wait
@@ -81,8 +81,8 @@ Partial Public Class frm_Form2
 
         '//Data Input 1
         intRslt = bll.Insert(mFormWait.cm_User, etData, mFormYear, arlNewSht, arlElmName)
-        ' Only a non-negative result leads to attachments, MoveForm and the information message.
-        If intRslt >= 0 Then
+        ' Only a saved record's ID leads to attachments, MoveForm and the information message.
+        If intRslt > 0 Then
             '// Process is Successful
             AddFileAttach()
             ' Attachments and MoveForm run while the wait window is still open, so it stays
@@ -106,7 +106,7 @@ Partial Public Class frm_Form2
         mFormWait.Dispose()
         Application.DoEvents()
     End Sub
-    Private Sub AddForm2() Handles txtGroupE1.TextChanged, txtGroupD1.TextChanged
+    Private Sub AddForm2()
         ' For each date picker, the record's ID comes from the picker's Tag and its ElementName
         ' from the label's Tag.
         MakeForm2(lblDate1, dtpDate1)

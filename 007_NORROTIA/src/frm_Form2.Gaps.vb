@@ -18,8 +18,10 @@ Partial Class frm_Form2
         Public Shared MSG As Object
     End Class
     Friend NotInheritable Class Cmn
-        Public Shared Function NZ(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' A value, or the default given when it is empty (Nothing, DBNull or blank text).
+        Public Shared Function NZ(ByVal value As Object, ByVal defaultValue As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) OrElse CStr(value).Trim = "" Then Return defaultValue
+            Return value
         End Function
     End Class
     Friend lblCheck As New Label
@@ -163,8 +165,10 @@ Partial Class frm_Form2
         isFromOpen = mFormYear
     End Sub
     Friend NotInheritable Class er
-        Public Shared Function getEr(ParamArray args() As Object) As Object
-            Return If(args.Length > 0, args(0), Nothing)
+        ' The text of a message by its number (the save's 1048, as its caller notes).
+        Public Shared Function getEr(ByVal number As Integer) As String
+            If number = 1048 Then Return "Data Already Save."
+            Return CStr(number)
         End Function
     End Class
     Friend gstrCIN As Object
@@ -197,6 +201,29 @@ Partial Class frm_Form2
 End Class
 
 Partial Class frm_Form2
+    ' The designer gives the form's controls no place: the fields its checks (aarv) read, then those
+    ' its save stages (AddForm2) beside their labels, are set in rows under Save, Generate and Close.
+    Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        WebUtil.PlaceRows(Me, {New Control() {btnSave, CommandButton4861, btnClose}, New Control() {chk_MFSONLN, text7, text3, txt_mas211},
+            New Control() {chk_0073, txt_mas011}, New Control() {chk_0077, chk_0091, chk_0092, chk_0093, chk_0094, chk_0095, chk_0096, chk_0097},
+            New Control() {txt_ValueA1, txt_DetailA1, txt_SubValueA1}, New Control() {txt_ValueB1, txt_DetailB1, txt_SubValueB1},
+            New Control() {txt_Code1, txt_CodeDetail1, txt_Required1}, New Control() {txt_ValueA2, txt_DetailA2, txt_SubValueA2},
+            New Control() {txt_ValueB2, txt_DetailB2, txt_SubValueB2, txt_Required2}, New Control() {txt_ValueA3, txt_DetailA3, txt_SubValueA3},
+            New Control() {txt_ValueB3, txt_DetailB3, txt_SubValueB3, txt_Required3}, New Control() {txt_ValueA4, txt_DetailA4, txt_SubValueA4},
+            New Control() {txt_ValueB4, txt_DetailB4, txt_SubValueB4}, New Control() {txt_TotalValue, txt_Required4, txt_Required5},
+            New Control() {txt_Required6, txt_Required7, txt_Required8}, New Control() {txt_Required9, txt_Required10},
+            New Control() {rdo_Type1, rdo_Type2, chk_Confirm, txt_DecisionNo}, New Control() {cbo_Manager, cbo_IssuingAuthority, cbo_TechnicalOffice},
+            New Control() {lblDate1, dtpDate1}, New Control() {lblDate2, dtpDate2}, New Control() {lblDate3, dtpDate3}, New Control() {lblOption, optOption},
+            New Control() {lblCheck, chkItem1, chkItem2, chkItem3, chkItem4, chkItem5, chkItem6, chkItem7, chkItem8, chkItem9, chkItem10, chkItem11, chkItem12},
+            New Control() {lblDetail1, ctlDetail1}, New Control() {lblDetail2, ctlDetail2}, New Control() {lblCombo, cmbCombo},
+            New Control() {lblText1, txtText1}, New Control() {lblText2, txtText2}, New Control() {lblText3, txtText3}, New Control() {lblText4, txtText4},
+            New Control() {lblGroupA, txtGroupA1, txtGroupA2, txtGroupA3, txtGroupA4}, New Control() {lblGroupB, txtGroupB1, txtGroupB2, txtGroupB3, txtGroupB4},
+            New Control() {lblGroupC, txtGroupC1, txtGroupC2, txtGroupC3, txtGroupC4}, New Control() {lblGroupD, txtGroupD1, txtGroupD2, txtGroupD3, txtGroupD4},
+            New Control() {lblGroupE, txtGroupE1, txtGroupE2, txtGroupE3, txtGroupE4}, New Control() {lblGroupF, txtGroupF1, txtGroupF2, txtGroupF3, txtGroupF4},
+            New Control() {lblText5, txtText5}, New Control() {lblText6, txtText6},
+            New Control() {lblGroupG, txtGroupG1, txtGroupG2, txtGroupG3, txtGroupG4}, New Control() {lblGroupH, txtGroupH1, txtGroupH2, txtGroupH3},
+            New Control() {lblGroupI, txtGroupI1}, New Control() {lblGroupJ, txtGroupJ1, txtGroupJ2, txtGroupJ3}, New Control() {lblText7, txtText7}})
+    End Sub
     ' The three-string kuw: the display text of a looked-up row, its non-blank parts joined by
     ' single spaces.
     Private Function kuw(ByVal first As String, ByVal second As String, ByVal third As String) As String

@@ -9,20 +9,42 @@ Namespace EForms1
         <Fact>
         Public Sub Form2ChecksBeforeSavingAndAnAmountWithoutARateIsCleared()
             ' A new Form 2, as the launcher opens it when the year has none (M9 Form2ToolStripMenuItem).
-            Dim frm As New frm_Form2
-            m_UnderTest.Add(frm)
-            frm.Sendoption("Form2", 0)
-            frm.MdiParent = Main
-            frm.Show()
+            Main.GetType().GetMethod("Form2ToolStripMenuItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {Nothing, EventArgs.Empty})
             Pump()
+            Dim frm = Opened(Of frm_Form2)()
             ' With no rate the amount is cleared once (it used to set itself over and over).
             Field(Of TextBox)(frm, "TextBox_Amount_5_6").Text = "40"
             Assert.Equal("", Field(Of TextBox)(frm, "TextBox_Amount_5_6").Text)
-            ' Save on an empty screen: the form's checks stop it with their message.
+            ' Typing into the placed boxes neither saves nor fails.
             Messages.Clear()
-            Field(Of Button)(frm, "btnSave").PerformClick()
+            AssertPlaced(Field(Of TextBox)(frm, "txtGroupD1")).Text = "D1"
+            AssertPlaced(Field(Of TextBox)(frm, "txtGroupA1")).Text = "A1"
             Pump()
-            Assert.NotEmpty(Messages)
+            Assert.Empty(Messages)
+            ' Save on an empty screen: the form's checks stop it with their message.
+            Dim save = Field(Of Button)(frm, "btnSave")
+            Press(save)
+            Assert.Single(Messages)
+            ' Filled, but a value over its total (row 2 over row 1) is refused and cleared.
+            For Each name In {"txt_ValueA1", "txt_DetailA1", "txt_SubValueA1", "txt_ValueB1", "txt_DetailB1", "txt_SubValueB1", "txt_Required1", "txt_ValueA2", "txt_DetailA2", "txt_SubValueA2", "txt_ValueB2", "txt_DetailB2", "txt_SubValueB2", "txt_Required2", "txt_ValueA3", "txt_DetailA3", "txt_SubValueA3", "txt_ValueB3", "txt_DetailB3", "txt_SubValueB3", "txt_Required3", "txt_ValueA4", "txt_DetailA4", "txt_SubValueA4", "txt_ValueB4", "txt_DetailB4", "txt_SubValueB4", "txt_TotalValue", "txt_Required4", "txt_Required5", "txt_Required6", "txt_Required7", "txt_Required8", "txt_Required9", "txt_Required10", "txt_DecisionNo"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "5"
+            Next
+            For Each name In {"cbo_Manager", "cbo_IssuingAuthority", "cbo_TechnicalOffice"}
+                AssertPlaced(Field(Of ComboBox)(frm, name)).Text = "Board"
+            Next
+            Press(Field(Of RadioButton)(frm, "rdo_Type1"))
+            Press(Field(Of CheckBox)(frm, "chk_Confirm"))
+            Field(Of TextBox)(frm, "txt_ValueA2").Text = "9"
+            Messages.Clear()
+            Press(save)
+            Assert.EndsWith("القيمة اكبر من الاجمالي ", Messages.Single())
+            Assert.Equal("", Field(Of TextBox)(frm, "txt_ValueA2").Text)
+            ' Within the totals the checks pass and the save runs; the data layer's column names are
+            ' hidden values (A.h.ad), so nothing is written and no success is claimed.
+            Field(Of TextBox)(frm, "txt_ValueA2").Text = "5"
+            Messages.Clear()
+            Press(save)
+            Assert.DoesNotContain(Messages, Function(m) m.Contains("مطلوب") OrElse m.Contains("الاجمالي") OrElse m.Contains("Data Already Save."))
             Assert.Equal(0, Query("SELECT * FROM Form2_tbl2").Rows.Count)
         End Sub
     End Class
