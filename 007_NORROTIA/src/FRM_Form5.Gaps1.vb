@@ -20,8 +20,9 @@ Partial Class FRM_Form5
     End Function
     Friend Sub WindowFormRetainer(ParamArray args() As Object)
     End Sub
-    Friend Function FinancialYear(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The financial year the form is kept for: the year chosen.
+    Friend Function FinancialYear() As Integer
+        Return FinYear
     End Function
     Friend Sub LoadCopies(ParamArray args() As Object)
     End Sub

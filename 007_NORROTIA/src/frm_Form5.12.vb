@@ -27,10 +27,19 @@ Partial Public Class frm_Form5
     ''' </summary>
     Dim frml As frm_wait
     ''' <summary>
-    ''' Passed to the XML generator; printing goes ahead only when it is above 5.
+    ''' Passed to the XML generator as its year (the form's year, Form5_CompanyId); printing goes
+    ''' ahead only when it is above 5. isyear is the form's record (Form5_ID).
     ''' </summary>
-    Dim operationflag As Integer
-    Dim isyear As Integer
+    ReadOnly Property operationflag As Integer
+        Get
+            Return Form5_CompanyId
+        End Get
+    End Property
+    ReadOnly Property isyear As Integer
+        Get
+            Return Form5_ID
+        End Get
+    End Property
 
     ''' <summary>
     ''' DoWork runs on a worker thread, so the Invoke branch normally runs and blocks until get_data

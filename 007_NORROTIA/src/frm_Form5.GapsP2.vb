@@ -11,7 +11,12 @@ Partial Public Class frm_Form5
     Private Const CodiceRamo As String = ""
     Friend WithEvents __n9d1e0e2d9459d06523ad13e2 As New TextBox
     Friend WithEvents __nbd3dd7a61e34584edd374ac1 As New TextBox
-    Private Const demoflag As String = ""
+    ' The program's demo flag (set by the registration check): a demo shows its notice instead of the PDF.
+    Private ReadOnly Property demoflag As Boolean
+        Get
+            Return gg_IsDemo
+        End Get
+    End Property
     Friend WithEvents TextBox56 As New TextBox
     Friend WithEvents TextBox61 As New TextBox
     Friend WithEvents TextBox60 As New TextBox
@@ -396,4 +401,19 @@ Partial Public Class frm_Form5
     Friend WithEvents TextBox14 As New TextBox
     Friend WithEvents TextBox18 As New TextBox
     Friend WithEvents TextBox9 As New TextBox
+End Class
+Partial Public Class frm_Form5
+    ' The designer gives the form's controls no place: the fields its checks (CheckValData) read, the
+    ' structure choice first, are set in rows under Save, Print (with its XML choice) and Close.
+    Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        WebUtil.PlaceRows(Me, {New Control() {btn_save, cmdPrint, btn_Close}, New Control() {Radio1, Radio2, Radio3, Radio4, Radio5},
+            New Control() {RadioButton1, RadioButton2, RadioButton3, RadioButton14, RadioButton15}, New Control() {RadioButton6, RadioButton7, RadioButton8},
+            New Control() {RadioButton9, RadioButton10, RadioButton11}, New Control() {RadioButton26, ComboBox9, ComboBox10}, New Control() {TextBox56, TextBox9, TextBox74},
+            New Control() {TextBox60, TextBox61}, New Control() {TextBox62, TextBox63}, New Control() {TextBox64, TextBox65}, New Control() {TextBox11, TextBox13, TextBox14},
+            New Control() {TextBox18, TextBox48}, New Control() {TextBox137, TextBox136, TextBox135}, New Control() {TextBox157, TextBox158, TextBox156},
+            New Control() {TextBox170, TextBox169, TextBox168}, New Control() {TextBox155, TextBox167}, New Control() {TextBox126, TextBox161, TextBox127},
+            New Control() {TextBox128, TextBox202, TextBox129}, New Control() {TextBox130, TextBox131}, New Control() {CheckBox5, TextBox138, CheckBox6, TextBox171},
+            New Control() {CheckBox7, TextBox204, CheckBox8, TextBox237}, New Control() {CheckBox9, TextBox270, CheckBox10, TextBox303},
+            New Control() {dateTimePicker1, dateTimePicker2, dateTimePicker3}, New Control() {DateTimePicker4, DateTimePicker5, dateTimePicker6}, New Control() {dateTimePicker7}})
+    End Sub
 End Class

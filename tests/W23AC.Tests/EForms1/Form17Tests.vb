@@ -10,9 +10,13 @@ Namespace EForms1
         Public Sub Form17SaveButtonRunsTheSaveWorker()
             Launch(Main, "ITRRIT_Form17")
             Dim frm = Opened(Of frm_Form17)()
-            Field(Of TextBox)(frm, "txtBCIN").Text = "U12345MH2020PTC123456"
-            Field(Of DateTimePicker)(frm, "dtpFinYear").Checked = True
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            AssertPlaced(Field(Of TextBox)(frm, "txtBCIN")).Text = "U12345MH2020PTC123456"
+            AssertPlaced(Field(Of DateTimePicker)(frm, "dtpaudfilatlrn")).Value = New Date(2020, 6, 30)
+            Press(Field(Of RadioButton)(frm, "rchoicenfra"))
+            For Each name In {"txtspacein", "txtFY", "txtfinadvisName", "txtFinadvisEmail"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "Typed " & name.Length
+            Next
+            Press(Field(Of Button)(frm, "btn_save"))
             Pump(2000)
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
             Dim rows = Query("SELECT * FROM tbl_Form17 WHERE DataInput = 'U12345MH2020PTC123456' AND ElementName = 'BCIN'")
@@ -21,7 +25,7 @@ Namespace EForms1
 
             ' A second save updates the rows the first one wrote.
             Field(Of TextBox)(frm, "txtBCIN").Text = "U12345MH2020PTC654321"
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            Press(Field(Of Button)(frm, "btn_save"))
             Pump(2000)
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
             Assert.Equal(count, Query("SELECT * FROM tbl_Form17").Rows.Count)
@@ -36,13 +40,17 @@ Namespace EForms1
             Dim list = Field(Of ListView)(chooser, "lvw_Form17_2_Data")
             Assert.Equal(1, list.Items.Count)
             list.Items(0).Selected = True
-            Field(Of Button)(chooser, "btn_update").PerformClick()
+            Press(Field(Of Button)(chooser, "btn_update"))
             Pump(1500)
             frm = Opened(Of frm_Form17)()
             Assert.Equal("U12345MH2020PTC654321", Field(Of TextBox)(frm, "txtBCIN").Text)
-            Assert.True(Field(Of DateTimePicker)(frm, "dtpFinYear").Checked)
+            Assert.Equal(New Date(2020, 6, 30), Field(Of DateTimePicker)(frm, "dtpaudfilatlrn").Value.Date)
+            Assert.True(Field(Of RadioButton)(frm, "rchoicenfra").Checked)
+            For Each name In {"txtspacein", "txtFY", "txtfinadvisName", "txtFinadvisEmail"}
+                Assert.Equal("Typed " & name.Length, Field(Of TextBox)(frm, name).Text)
+            Next
             Field(Of TextBox)(frm, "txtBCIN").Text = "U12345MH2020PTC111111"
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            Press(Field(Of Button)(frm, "btn_save"))
             Pump(2000)
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
             Assert.Equal(count, Query("SELECT * FROM tbl_Form17").Rows.Count)

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Windows.Forms
 Imports NORROTIA
 Imports Xunit
@@ -10,12 +11,42 @@ Namespace EForms1
         Public Sub Form5SaveRunsItsChecksFirst()
             Launch(Main, "ITRRIT_Form5")
             Dim frm = Opened(Of frm_Form5)()
-            ' Save on an empty screen: the form's first check answers and nothing is written.
+            ' Save on an empty screen: the form's first check (the structure choice) answers and nothing is written.
             Messages.Clear()
-            Field(Of Button)(frm, "btn_save").PerformClick()
-            Pump()
+            Dim save = Field(Of Button)(frm, "btn_save")
+            Press(save)
             Assert.Single(Messages)
             Assert.Equal(4, Field(Of TabControl)(frm, "TabControl1").SelectedIndex)
+            ' The structure is chosen on the screen and the codes its checks compare are typed in.
+            Press(Field(Of RadioButton)(frm, "RadioButton1"))
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox9")).Text = "A"
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox10")).Text = "B"
+            For Each name In {"TextBox56", "TextBox9", "TextBox74", "TextBox60", "TextBox62", "TextBox64", "TextBox11", "TextBox13", "TextBox14", "TextBox18", "TextBox48", "TextBox137", "TextBox136", "TextBox135", "TextBox157", "TextBox158", "TextBox156", "TextBox170", "TextBox169", "TextBox168", "TextBox155", "TextBox167", "TextBox126", "TextBox161", "TextBox127", "TextBox128", "TextBox202", "TextBox129", "TextBox130", "TextBox131"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "2"
+            Next
+            ' A serial number not above its number is refused and cleared.
+            Field(Of TextBox)(frm, "TextBox61").Text = "2"
+            Messages.Clear()
+            Press(save)
+            Assert.Single(Messages)
+            Assert.Equal("", Field(Of TextBox)(frm, "TextBox60").Text)
+            Field(Of TextBox)(frm, "TextBox60").Text = "2"
+            For Each name In {"TextBox61", "TextBox63", "TextBox65"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "1"
+            Next
+            ' The checks pass; the save stops where a new answer's ID default is a hidden value (A.k.sj(220912)).
+            Messages.Clear()
+            Dim ex = Record.Exception(Sub() Press(save))
+            Assert.Empty(Messages)
+            Assert.IsType(Of InvalidCastException)(ex.InnerException)
+            ' Print passes its check on the form's year and asks where the file goes.
+            Dim before = Directory.GetFiles(Application.StartupPath, "XML*_FromAF.xml")
+            Press(Field(Of RadioButton)(frm, "Radio1"))
+            Press(Field(Of Button)(frm, "cmdPrint"))
+            For Each f In Directory.GetFiles(Application.StartupPath, "XML*_FromAF.xml").Except(before)
+                File.Delete(f)
+            Next
+            Assert.StartsWith("Select a XML File:", Messages.Single())
         End Sub
     End Class
 End Namespace
