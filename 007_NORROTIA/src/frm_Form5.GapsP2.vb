@@ -404,9 +404,9 @@ Partial Public Class frm_Form5
 End Class
 Partial Public Class frm_Form5
     ' The designer gives the form's controls no place: the fields its checks (CheckValData) read, the
-    ' structure choice first, are set in rows under Save, Print (with its XML choice) and Close.
+    ' structure choice first, are set in rows under Save and Print (with its XML choice).
     Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        WebUtil.PlaceRows(Me, {New Control() {btn_save, cmdPrint, btn_Close}, New Control() {Radio1, Radio2, Radio3, Radio4, Radio5},
+        WebUtil.PlaceRows(Me, {New Control() {btn_save, cmdPrint}, New Control() {Radio1, Radio2, Radio3, Radio4, Radio5},
             New Control() {RadioButton1, RadioButton2, RadioButton3, RadioButton14, RadioButton15}, New Control() {RadioButton6, RadioButton7, RadioButton8},
             New Control() {RadioButton9, RadioButton10, RadioButton11}, New Control() {RadioButton26, ComboBox9, ComboBox10}, New Control() {TextBox56, TextBox9, TextBox74},
             New Control() {TextBox60, TextBox61}, New Control() {TextBox62, TextBox63}, New Control() {TextBox64, TextBox65}, New Control() {TextBox11, TextBox13, TextBox14},

@@ -40,7 +40,8 @@ Partial Public Class uc_MdiMain
     Private NotInheritable Class QueryString
         Friend Const [DS_COMPANY_MAS_MODE] As String = ""
         Friend Const [DS_COMPANY_MAS_MODE_FALSE] As String = ""
-        Friend Const [DS_FB_Form1A_Director] As String = ""
+        ' The form type INC-1 filings are saved and listed under, as the E-Forms menu's launcher (M7) passes it.
+        Friend Const [DS_FB_Form1A_Director] As String = "EDIT"
         Friend Const [QS_ADD] As String = CommonConstants.AllotformNew
         Friend Const [QS_UPDATE] As String = CommonConstants.AllotformUpdate
     End Class

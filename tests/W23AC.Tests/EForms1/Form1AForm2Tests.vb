@@ -62,6 +62,12 @@ Namespace EForms1
             again.Close()
             Pump()
             CompanyMasterClick()
+            Dim chooserU3 = Opened(Of frm_Form1A_NewOrUpdate)()
+            Assert.Equal(1, Field(Of ListView)(chooserU3, "lvw_Form1A_2_Data").Items.Count)
+            chooserU3.Close()
+            Pump()
+            ' The E-Forms menu's launcher (M7) lists the same filing.
+            Launch(Main, "CompanyMst")
             Assert.Equal(1, Field(Of ListView)(Opened(Of frm_Form1A_NewOrUpdate)(), "lvw_Form1A_2_Data").Items.Count)
         End Sub
     End Class
