@@ -60,7 +60,7 @@ Partial Public Class FORMDPT_3
     Public Sub SendOption(ByVal FrmType As String, ByVal MasterRecordId As Integer)
         frmbuttonVisible(Me)
         DTy = oLGSX.Year
-        sMasterRecordId = MasterRecordId
+        sMasterRecordId = Math.Max(MasterRecordId, 0)
     End Sub
 
     ''' <summary>
@@ -106,8 +106,6 @@ Partial Public Class FORMDPT_3
     ''' short-lived BLL instance is used and released.
     ''' </summary>
     Private Sub SetValueTxt() Handles BTLOAD.Click
-        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
-        Dim DtDPT As Object
         If sMasterRecordId > 0 Then
             BLLDPT = New W23ACBLL.Form_DPT3_BLL
             DtDPT = BLLDPT.GetFrom_DPT3(oLGSX.SLoginId, sMasterRecordId)
@@ -132,7 +130,6 @@ Partial Public Class FORMDPT_3
     ''' which already holds the staged master row.
     ''' </summary>
     Private Sub SimpanData()
-        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
         Dim ListValue As ArrayList
         Dim msgerr As BrasatiaException.BrasatiaException
         FThread = New frm_wait
@@ -179,7 +176,6 @@ Partial Public Class FORMDPT_3
     ''' date converted by DateToNumber, and Fyear is the year taken in SendOption.
     ''' </summary>
     Private Sub SetMasterTable()
-        Dim BLLDPT As W23ACBLL.Form_DPT3_BLL
         BLLDPT = New W23ACBLL.Form_DPT3_BLL
         With BLLDPT.Data_Master_Form_DPT3
             .Id = sMasterRecordId

@@ -46,6 +46,9 @@ Partial Public Class FORMDPT_3
         w.Show()
         Application.DoEvents()
 
+        ' The return made is the one shown, for the year worked on, into the day's folder.
+        dps = DTy : dpw = sMasterRecordId
+        Directory.CreateDirectory(Path.GetDirectoryName(xmlfilepathtxn))
         Dim GenerateXML_FormM As New cls_GenerateXML_FormDPT3(dps, dpw)
 
 

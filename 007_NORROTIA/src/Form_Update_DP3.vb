@@ -58,16 +58,17 @@ Partial Public Class Form_Update_DP3
 
         ' Rows are added only when the named table exists and has rows; otherwise the list stays
         ' empty after the Clear above.
-        If Not (Ds_FS.Tables("tasw_form_dpt_3_mstr")) Is Nothing Then
+        If Not (Ds_FS.Tables("Master_Form_DPT3")) Is Nothing Then
 
-            If Ds_FS.Tables("tasw_form_dpt_3_mstr").Rows.Count > 0 Then
-                For Each row As DataRow In Ds_FS.Tables("tasw_form_dpt_3_mstr").Rows
+            If Ds_FS.Tables("Master_Form_DPT3").Rows.Count > 0 Then
+                For Each row As DataRow In Ds_FS.Tables("Master_Form_DPT3").Rows
                     Dim _list_FSMstr As ListViewItem
-                    ' The visible text is fs_FormNo, shown under the "Date Stamp" column, while
-                    ' record_id goes into the zero-width second column so each row can be mapped
+                    ' The visible text is the date the return was saved for (DataInput1), shown
+                    ' under the "Date Stamp" column, while its Id goes into the zero-width second
+                    ' column so each row can be mapped
                     ' back to its record.
-                    _list_FSMstr = Me.lvw_Form2_Data.Items.Add(UtilHelper.SetString(row("fs_FormNo")))
-                    _list_FSMstr.SubItems.Add(row("record_id"))
+                    _list_FSMstr = Me.lvw_Form2_Data.Items.Add(Format(UtilHelper.NumberToDate(row("DataInput1")), "dd/MM/yyyy"))
+                    _list_FSMstr.SubItems.Add(row("Id"))
 
                 Next
             End If
@@ -81,7 +82,7 @@ Partial Public Class Form_Update_DP3
             Me.Hide()
             Application.DoEvents()
             objFs = New FORMDPT_3
-            ' Val turns the hidden record_id text into a number, so a row holding "17" opens
+            ' Val turns the hidden Id text into a number, so a row holding "17" opens
             ' record 17.
             objFs.SendOption(_int_FrmType, Val(Me.lvw_Form2_Data.SelectedItems(0).SubItems(1).Text))
             objFs.MdiParent = FormsModule.MdiParentForm

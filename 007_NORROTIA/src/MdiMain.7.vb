@@ -709,7 +709,7 @@ Partial Public Class MdiMain
     End Sub
 
     ''' <summary>
-    ''' Rows in Form_DPT3 open the Form_Update_DP3 chooser in "EDIT" mode. An empty table passes
+    ''' Rows in Master_Form_DPT3 open the Form_Update_DP3 chooser in "EDIT" mode. An empty table passes
     ''' option 0 and a missing table passes option 1, the reverse of the Form 8 and Form 23 mapping.
     ''' Only the new-entry form is tracked in DPT3Frm, so the chooser is not covered by the
     ''' single-instance check.
@@ -718,8 +718,8 @@ Partial Public Class MdiMain
         Me.Cursor = Cursors.WaitCursor
         Dim ObjDPT3_BLL As New Form_DPT3_BLL
         Dim ds As Data.DataSet = ObjDPT3_BLL.GetMaster_Form_DPT3(GetassType, GetBizsno)
-        If Not ds.Tables("Form_DPT3") Is Nothing Then
-            If ds.Tables("Form_DPT3").Rows.Count > 0 Then
+        If Not ds.Tables("Master_Form_DPT3") Is Nothing Then
+            If ds.Tables("Master_Form_DPT3").Rows.Count > 0 Then
                 Dim frmEdit As Form_Update_DP3 = New Form_Update_DP3
                 frmEdit.Sendoption("EDIT")
                 Me.Cursor = Cursors.Default

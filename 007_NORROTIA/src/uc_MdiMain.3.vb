@@ -169,7 +169,7 @@ Partial Public Class uc_MdiMain
         Me.Cursor = Cursors.WaitCursor
         Dim objform_dpt3_bll As New Form_DPT3_BLL()
         Dim dsform_dpt3 As DataSet
-        dsform_dpt3 = objform_dpt3_bll.GetMaster_Form_DPT3(CLSCompny.c_CoRegNo, CLSCompny.c_CompId)
+        dsform_dpt3 = objform_dpt3_bll.GetMaster_Form_DPT3(CLSCompny.c_CoRegNo, FinYear)
         If dsform_dpt3.Tables(TBL_FB_Form_DPT3_DB) IsNot Nothing Then
 
             If dsform_dpt3.Tables(TBL_FB_Form_DPT3_DB).Rows.Count > 0 Then

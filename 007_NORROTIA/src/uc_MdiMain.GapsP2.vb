@@ -17,7 +17,8 @@ Partial Public Class uc_MdiMain
     Friend WithEvents ContextMenuStrip28 As New ContextMenuStrip
     Friend WithEvents ContextMenuStrip22 As New ContextMenuStrip
     Private Const DS_Company_Id As String = ""
-    Private Const TBL_FB_Form_DPT3_DB As String = ""
+    ' The DPT-3 returns' table, as the data layer's GetMaster_Form_DPT3 names it.
+    Private Const TBL_FB_Form_DPT3_DB As String = "Master_Form_DPT3"
     Private Const DPT3_TITLE As String = ""
     Private Const TBL_FB_Form_ADT_1 As String = ""
     Private Const ADT1_TITLE As String = ""

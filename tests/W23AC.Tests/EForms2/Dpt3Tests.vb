@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Windows.Forms
 Imports NORROTIA
 Imports Xunit
@@ -8,12 +9,56 @@ Namespace EForms2
         Inherits EFormTestBase
 
         <Fact>
-        Public Sub Dpt3SaveButtonRunsTheFormsOwnChecks()
-            Dim f As New FORMDPT_3
-            f.SendOption("EDIT", 1)
-            Open(f)
-            Member(Of Button)(f, "btn_save").PerformClick()
+        Public Sub Dpt3SavesTheTypedItemsShowsThemThroughTheChooserAndWritesItsXml()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            main.WindowState = FormWindowState.Maximized
+            main.Show()
+            Dim launch As Action = Sub() GetType(MdiMain).GetMethod("DpT3_checkandwork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            launch()
+            Pump()
+            Dim f = main.MdiChildren.OfType(Of FORMDPT_3)().Single()
+            m_UnderTest.Add(f)
+            Dim paidUp = Member(Of TextBox)(f, "tbl_01_28_1_1_1a")
+            Dim item20 = Member(Of TextBox)(f, "txtDPT_20")
+            Dim save = Member(Of Button)(f, "btn_save")
+            For Each c As Control In {paidUp, item20, save}
+                Assert.True(f.ClientRectangle.Contains(c.Bounds) AndAlso c.Width > 0 AndAlso c.Parent Is f, f.ClientRectangle.ToString() & c.Bounds.ToString())
+            Next
+            paidUp.Text = "1000"
+            Member(Of TextBox)(f, "tbl_01_31h_1_2_3").Text = "250"
+            item20.Text = "Bank of Baroda"
+            save.PerformClick()
+            Pump()
+            ' The save's own checks warn of a bank field no screen places, then the save goes on.
             Assert.Contains(m_Closed, Function(m) m.Contains("firma corezpondentului bancar"))
+            Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
+            Assert.Equal("Bank of Baroda", Rows("SELECT DataInput FROM From_DPT3 WHERE ElementName = 'DPT_20'").Rows(0)(0))
+            f.Close()
+
+            launch()
+            Pump()
+            Dim chooser = Application.OpenForms.OfType(Of Form_Update_DP3)().Single()
+            m_UnderTest.Add(chooser)
+            Dim list = Member(Of ListView)(chooser, "lvw_Form2_Data")
+            Assert.Equal(1, list.Items.Count)
+            list.Items(0).Selected = True
+            Member(Of Button)(chooser, "btn_update").PerformClick()
+            Pump()
+            Dim g = main.MdiChildren.OfType(Of FORMDPT_3)().Single(Function(x) x IsNot f)
+            m_UnderTest.Add(g)
+            Assert.Equal("Bank of Baroda", Member(Of TextBox)(g, "txtDPT_20").Text)
+            Assert.Equal("750", Member(Of TextBox)(g, "tbl_01_31m_1_2_3").Text)
+
+            ' Typing into its "XML as of" box writes the return into the day's folder.
+            Dim xml = Path.Combine(Application.StartupPath, "INTERBANK_XML", Date.Now.ToString("ddMMyyyy"), "UTG.xml")
+            If File.Exists(xml) Then File.Delete(xml)
+            Member(Of TextBox)(g, "txtasof9").Text = "1"
+            Pump()
+            Assert.True(File.Exists(xml))
+            File.Delete(xml)
+            gg_MdiMain = Nothing
         End Sub
     End Class
 End Namespace
