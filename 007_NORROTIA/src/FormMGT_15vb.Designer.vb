@@ -245,7 +245,7 @@ Partial Class FormMGT_15vb
         Me.LblDay.Name = "LblDay"
         Me.LblDay.Size = New System.Drawing.Size(30, 13)
         Me.LblDay.TabIndex = 5
-        Me.LblDay.Tag = ""
+        Me.LblDay.Tag = "LblDay"
         Me.LblDay.Text = ""
         '
         'Label20
@@ -415,7 +415,7 @@ Partial Class FormMGT_15vb
         Me.lbl_Sign.Name = "lbl_Sign"
         Me.lbl_Sign.Size = New System.Drawing.Size(200, 13)
         Me.lbl_Sign.TabIndex = 19
-        Me.lbl_Sign.Tag = ""
+        Me.lbl_Sign.Tag = "lbl_Sign"
         Me.lbl_Sign.Text = ""
         '
         'Txt_Com
@@ -472,7 +472,7 @@ Partial Class FormMGT_15vb
         Me.lblcom.Name = "lblcom"
         Me.lblcom.Size = New System.Drawing.Size(200, 13)
         Me.lblcom.TabIndex = 22
-        Me.lblcom.Tag = ""
+        Me.lblcom.Tag = "lblcom"
         Me.lblcom.Text = ""
         '
         'Txt_Summary
@@ -529,7 +529,7 @@ Partial Class FormMGT_15vb
         Me.lbl_summary.Name = "lbl_summary"
         Me.lbl_summary.Size = New System.Drawing.Size(200, 13)
         Me.lbl_summary.TabIndex = 25
-        Me.lbl_summary.Tag = ""
+        Me.lbl_summary.Tag = "lbl_summary"
         Me.lbl_summary.Text = ""
         '
         'Txt_other
@@ -586,7 +586,7 @@ Partial Class FormMGT_15vb
         Me.lbother.Name = "lbother"
         Me.lbother.Size = New System.Drawing.Size(200, 13)
         Me.lbother.TabIndex = 28
-        Me.lbother.Tag = ""
+        Me.lbother.Tag = "lbother"
         Me.lbother.Text = ""
         '
         'Txt_Respect
@@ -643,7 +643,7 @@ Partial Class FormMGT_15vb
         Me.lblrespect.Name = "lblrespect"
         Me.lblrespect.Size = New System.Drawing.Size(200, 13)
         Me.lblrespect.TabIndex = 31
-        Me.lblrespect.Tag = ""
+        Me.lblrespect.Tag = "lblrespect"
         Me.lblrespect.Text = ""
         '
         'Txt_Particular
@@ -700,7 +700,7 @@ Partial Class FormMGT_15vb
         Me.lbl_participation.Name = "lbl_participation"
         Me.lbl_participation.Size = New System.Drawing.Size(200, 13)
         Me.lbl_participation.TabIndex = 34
-        Me.lbl_participation.Tag = ""
+        Me.lbl_participation.Tag = "lbl_participation"
         Me.lbl_participation.Text = ""
         '
         'Txt_Busseness
@@ -757,7 +757,7 @@ Partial Class FormMGT_15vb
         Me.lblBuss.Name = "lblBuss"
         Me.lblBuss.Size = New System.Drawing.Size(200, 13)
         Me.lblBuss.TabIndex = 37
-        Me.lblBuss.Tag = ""
+        Me.lblBuss.Tag = "lblBuss"
         Me.lblBuss.Text = ""
         '
         'GroupBox2
@@ -811,7 +811,7 @@ Partial Class FormMGT_15vb
         Me.lblwetherquo.Name = "lblwetherquo"
         Me.lblwetherquo.Size = New System.Drawing.Size(200, 13)
         Me.lblwetherquo.TabIndex = 40
-        Me.lblwetherquo.Tag = ""
+        Me.lblwetherquo.Tag = "lblwetherquo"
         Me.lblwetherquo.Text = ""
         '
         'Txt_Member
@@ -868,7 +868,7 @@ Partial Class FormMGT_15vb
         Me.lblMemberatt.Name = "lblMemberatt"
         Me.lblMemberatt.Size = New System.Drawing.Size(200, 13)
         Me.lblMemberatt.TabIndex = 43
-        Me.lblMemberatt.Tag = ""
+        Me.lblMemberatt.Tag = "lblMemberatt"
         Me.lblMemberatt.Text = ""
         '
         'Txt_Name
@@ -924,7 +924,7 @@ Partial Class FormMGT_15vb
         Me.lblchName.Name = "lblchName"
         Me.lblchName.Size = New System.Drawing.Size(200, 13)
         Me.lblchName.TabIndex = 46
-        Me.lblchName.Tag = ""
+        Me.lblchName.Tag = "lblchName"
         Me.lblchName.Text = ""
         '
         'GroupBox4
@@ -978,7 +978,7 @@ Partial Class FormMGT_15vb
         Me.lblName.Name = "lblName"
         Me.lblName.Size = New System.Drawing.Size(200, 13)
         Me.lblName.TabIndex = 49
-        Me.lblName.Tag = ""
+        Me.lblName.Tag = "lblName"
         Me.lblName.Text = ""
         '
         'txt_VenueCompany
@@ -1025,7 +1025,7 @@ Partial Class FormMGT_15vb
         Me.lblAnnualMe.Name = "lblAnnualMe"
         Me.lblAnnualMe.Size = New System.Drawing.Size(200, 13)
         Me.lblAnnualMe.TabIndex = 51
-        Me.lblAnnualMe.Tag = ""
+        Me.lblAnnualMe.Tag = "lblAnnualMe"
         Me.lblAnnualMe.Text = ""
         '
         'Label7
@@ -1057,7 +1057,7 @@ Partial Class FormMGT_15vb
         Me.lblEnddate.Name = "lblEnddate"
         Me.lblEnddate.Size = New System.Drawing.Size(200, 13)
         Me.lblEnddate.TabIndex = 54
-        Me.lblEnddate.Tag = ""
+        Me.lblEnddate.Tag = "lblEnddate"
         Me.lblEnddate.Text = ""
         '
         'dtp_StrartDate
@@ -1079,7 +1079,7 @@ Partial Class FormMGT_15vb
         Me.lblStartDate.Name = "lblStartDate"
         Me.lblStartDate.Size = New System.Drawing.Size(200, 13)
         Me.lblStartDate.TabIndex = 56
-        Me.lblStartDate.Tag = ""
+        Me.lblStartDate.Tag = "lblStartDate"
         Me.lblStartDate.Text = ""
         '
         'Label3
@@ -1109,7 +1109,7 @@ Partial Class FormMGT_15vb
         Me.bl_DateAnuMeeting.Name = "bl_DateAnuMeeting"
         Me.bl_DateAnuMeeting.Size = New System.Drawing.Size(200, 13)
         Me.bl_DateAnuMeeting.TabIndex = 59
-        Me.bl_DateAnuMeeting.Tag = ""
+        Me.bl_DateAnuMeeting.Tag = "bl_DateAnuMeeting"
         Me.bl_DateAnuMeeting.Text = ""
         '
         'Txt_Dateofissue

@@ -344,7 +344,7 @@ Public Class FormMGT_15vb
             GetDataFromDataBaseToControlMD()
             F_wait.Close()
             Me.Refresh()
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Record saved successfully.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             F_wait.Close()
             Application.DoEvents()
@@ -482,47 +482,47 @@ Public Class FormMGT_15vb
     Private Function Validate_DataMGT() As Boolean
         Dim blnValid As Boolean = False
         If Not Txt_Dateofissue.Checked Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the date of the meeting.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Dateofissue.Focus()
         ElseIf Not dtp_StrartDate.Checked Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the start date.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dtp_StrartDate.Focus()
         ElseIf dtp_EndDate.Value.ToString(UtilHelper.Dateformatarea) <= dtp_StrartDate.Value.ToString(UtilHelper.Dateformatarea) Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("The end date must be later than the start date.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dtp_EndDate.Focus()
         ElseIf Not dtp_EndDate.Checked Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the end date.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dtp_EndDate.Focus()
         ElseIf Len(Trim(txt_VenueCompany.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the venue of the meeting.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_VenueCompany.Focus()
         ElseIf rub_AGM.Checked AndAlso Len(Trim(Txt_Name.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the name.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Name.Focus()
         ElseIf rub_AGM.Checked = False And Reb_AGM_No.Checked = False Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please choose Yes or No.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ElseIf Len(Trim(Txt_Member.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the number of members present.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Member.Focus()
         ElseIf CDbl(Txt_Member.Text) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("The number of members present cannot be zero.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Member.Focus()
         ElseIf rubqoioum.Checked = False And rgb_Wether.Checked = False Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please say whether the quorum was present.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ElseIf Len(Trim(Txt_Busseness.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the business transacted.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Busseness.Focus()
         ElseIf Len(Trim(Txt_Particular.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the particulars of participation.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Particular.Focus()
         ElseIf Len(Trim(Txt_Respect.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the particulars in respect of the meeting.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Respect.Focus()
         ElseIf Len(Trim(Txt_Summary.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the summary.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Summary.Focus()
         ElseIf Len(Trim(Txt_Com.Text)) = 0 Then
-            MessageBox.Show("", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the comments.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Com.Focus()
         Else
             blnValid = True

@@ -9,12 +9,13 @@ Namespace EForms2
         Inherits EFormTestBase
 
         <Fact>
-        Public Sub Mgt15SavesForTheCompanyAndYearAndWritesItsXml()
-            Dim f = Open(New FormMGT_15vb)
+        Public Sub Mgt15SavesForTheCompanyAndYearShowsItAgainAndWritesItsXml()
+            ' As Mdimain.9's launcher does: the option is sent before the screen is shown.
+            Dim f As New FormMGT_15vb
             f.SendOption(0)
-            Pump()
+            Open(f)
             Field(Of Button)(f, "btn_save").PerformClick()
-            Assert.Single(m_Closed)
+            Assert.Equal(": Please enter the date of the meeting.", Assert.Single(m_Closed))
             Assert.Equal(0, Rows("SELECT * FROM Form_MGT_15").Rows.Count)
 
             Dim issue = Field(Of DateTimePicker)(f, "Txt_Dateofissue")
@@ -28,24 +29,24 @@ Namespace EForms2
             Field(Of TextBox)(f, "Txt_Member").Text = "12"
             Field(Of RadioButton)(f, "rubqoioum").Checked = True
             For Each n In {"Txt_Busseness", "Txt_Particular", "Txt_Respect", "Txt_Summary", "Txt_Com"}
-                Field(Of TextBox)(f, n).Text = n & " text"
+                Dim box = Field(Of TextBox)(f, n)
+                Assert.True(box.Parent.ClientRectangle.Contains(box.Bounds) AndAlso box.Width > 0)
+                box.Text = n & " text"
             Next
-            ' The answers are told apart on reload by their labels' Tags, which the designer holds as
-            ' hidden values (empty here): the reload after the save cannot place them, only the save
-            ' itself is checked.
-            Try
-                Field(Of Button)(f, "btn_save").PerformClick()
-            Catch ex As FormatException
-            End Try
-            Dim saved = Rows("SELECT FYear, ElementName FROM Form_MGT_15 ORDER BY Id")
-            Assert.Equal(17, saved.Rows.Count)
-            Assert.All(saved.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2023L, CLng(r("FYear"))))
-            Assert.Equal("Mumbai", saved.Rows(3)("ElementName"))
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
+            Dim saved = Rows("SELECT FYear, DataInput, ElementName FROM Form_MGT_15 WHERE DataInput = 'lblAnnualMe'")
+            Assert.Equal(2023L, CLng(saved.Rows(0)("FYear")))
+            Assert.Equal("Mumbai", saved.Rows(0)("ElementName"))
             f.Close()
 
-            Dim g = Open(New FormMGT_15vb)
+            Dim g As New FormMGT_15vb
             g.SendOption(0)
-            Pump()
+            Open(g)
+            Assert.Equal("Mumbai", Field(Of TextBox)(g, "txt_VenueCompany").Text)
+            Assert.Equal(New Date(2023, 10, 2), Field(Of DateTimePicker)(g, "dtp_EndDate").Value.Date)
+            Assert.True(Field(Of RadioButton)(g, "Reb_AGM_No").Checked)
+            Assert.Equal("Txt_Com text", Field(Of TextBox)(g, "Txt_Com").Text)
             Dim folder = Path.Combine(Application.StartupPath, "Temp_Form", "MGT15")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
             ' Its XML structure is read under hidden names, so the file holds what they give.
