@@ -352,7 +352,7 @@ Public Class frm_FormMBP1
     ''' <summary>
     ''' Queues one record for each grid row and then the header. The hidden id in column 4 defaults
     ''' through XMLCURRENCY_DEFAULT_VALUE for rows that were never saved. The date in column 3 is
-    ''' parsed with CDate from its display text, so every row needs a parseable date there.
+    ''' read day first (as typed in India, 15/06/2014), so every row needs a parseable date there.
     ''' </summary>
     Private Sub AddFormMBP1List()
         Dim i As Integer
@@ -361,7 +361,7 @@ Public Class frm_FormMBP1
             _FormMBP1BLL.Data_FormMBP1.NameOfCompany = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(0).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.Data_FormMBP1.NatureOfInterest = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(2).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.Data_FormMBP1.Shareholding = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(1).Value, XMLTEXTBOX_DEFAULT_LENGTH))
-            _FormMBP1BLL.Data_FormMBP1.DateIntrstChanged = CStr(WebControlCS.UtilHelper.DateToNumber(CDate(Me.grd_NoticeDetails.Rows(i).Cells(3).Value)))
+            _FormMBP1BLL.Data_FormMBP1.DateIntrstChanged = CStr(WebControlCS.UtilHelper.DateToNumber(Convert.ToDateTime(Me.grd_NoticeDetails.Rows(i).Cells(3).Value, New Globalization.CultureInfo("en-IN"))))
             _FormMBP1BLL.Data_FormMBP1.FrmType = _tit
             _FormMBP1BLL.Data_FormMBP1.FlagC1 = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(5).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.AddFormMBP1List()

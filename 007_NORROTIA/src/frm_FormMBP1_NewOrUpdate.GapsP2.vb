@@ -1,10 +1,21 @@
 ' Members that frm_FormMBP1_NewOrUpdate uses and no piece declares, written from their callers.
-' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
-' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class frm_FormMBP1_NewOrUpdate
-    Friend WithEvents mdi As New Form
-    Private Const msg_titles As String = ""
-    Private Const tr As String = ""
-    Private Const id_row As String = ""
+    ' The main window the notice opens in.
+    Private ReadOnly Property mdi As Form
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
+    Private ReadOnly msg_titles As String = M_APP_NAME
+    ' The company and the financial year worked on, whose notices are listed.
+    Private ReadOnly Property tr As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Private ReadOnly Property id_row As Integer
+        Get
+            Return FinYear
+        End Get
+    End Property
 End Class

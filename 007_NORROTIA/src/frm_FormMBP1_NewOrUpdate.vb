@@ -5,17 +5,18 @@ Imports System.Data
 Imports BrasatiaException
 
 ''' <summary>
-''' Lists report lines and lets the user open, create or delete them. On Load a BackgroundWorker
-''' starts, and its DoWork marshals load_data back onto the UI thread. load_data fetches an Items
-''' set and a Line set through FormMBP1_BLL for tr and id_row. It then matches each item to a Line
-''' row by ID_REPORT and shows the joined three-part name. New and update open frm_FormMBP1 under
+''' Lists the year's MBP-1 notices and lets the user open, create or delete them. On Load a
+''' BackgroundWorker starts, and its DoWork marshals load_data back onto the UI thread. load_data
+''' fetches the notices (tbl_FormMbp1_2) and the directors (DirectorMas) through FormMBP1_BLL for
+''' the company tr and the year id_row. It then matches each notice to its director by cnt and
+''' shows the joined three-part name. New and update open frm_FormMBP1 under
 ''' mdi with an ID (0 for new) and close this window, while the Delete key removes a line and
 ''' reloads the list.
 ''' </summary>
 Public Class frm_FormMBP1_NewOrUpdate
 
     ''' <summary>
-    ''' Receives the "Items" table from GetData and is replaced on every reload.
+    ''' Receives the "tbl_FormMbp1_2" table from GetData and is replaced on every reload.
     ''' </summary>
     Dim data As New DataSet
     Dim _BO As FormMBP1_BLL
@@ -25,8 +26,8 @@ Public Class frm_FormMBP1_NewOrUpdate
     'đối tương wait. dùng cho chức năng load
     Dim waitobj As frm_wait
     ''' <summary>
-    ''' Receives the "Line" table from GetMasterdata; its rows are looked up by ID_REPORT for each
-    ''' item.
+    ''' Receives the "DirectorMas" table from GetMasterdata; its rows are looked up by cnt for each
+    ''' notice.
     ''' </summary>
     Dim dTable1 As New DataSet
     ''' <summary>
@@ -64,21 +65,21 @@ Public Class frm_FormMBP1_NewOrUpdate
         data = _BO.GetData(tr, id_row)
         dTable1 = _BO.GetMasterdata(tr, id_row)
         _BO = Nothing
-        If data.Tables("Items") IsNot Nothing Then
-            If (data.Tables("Items").Rows.Count > 0) Then
+        If data.Tables("tbl_FormMbp1_2") IsNot Nothing Then
+            If (data.Tables("tbl_FormMbp1_2").Rows.Count > 0) Then
                 Dim sub_item As ListViewItem
-                For Each rowup As DataRow In data.Tables("Items").Rows
+                For Each rowup As DataRow In data.Tables("tbl_FormMbp1_2").Rows
                     If dTable1 IsNot Nothing Then
-                        If dTable1.Tables("Line") IsNot Nothing Then
-                            If dTable1.Tables("Line").Rows.Count > 0 Then
+                        If dTable1.Tables("DirectorMas") IsNot Nothing Then
+                            If dTable1.Tables("DirectorMas").Rows.Count > 0 Then
 
                                 Dim x As DataRow()
-                                ' Builds a DataTable.Select filter comparing ID_REPORT as a quoted
-                                ' string against the item's item_refer_id; only the first match is
+                                ' Builds a DataTable.Select filter comparing cnt as a quoted
+                                ' string against the notice's DirectorID; only the first match is
                                 ' used.
-                                x = dTable1.Tables("Line").Select("ID_REPORT = '" & UtilHelper.Val(rowup("item_refer_id")) & "'")
+                                x = dTable1.Tables("DirectorMas").Select("cnt = '" & UtilHelper.Val(rowup("DirectorID")) & "'")
                                 If x.Length > 0 Then
-                                    fullname = chuoi_mota(UtilHelper.Val(x(0)("LINE_NAME_L1")), UtilHelper.Val(x(0)("LINE_NAME_L2")), UtilHelper.Val(x(0)("LINE_NAME_L3")))
+                                    fullname = chuoi_mota(UtilHelper.GetStringValue(x(0)("FName")), UtilHelper.GetStringValue(x(0)("MName")), UtilHelper.GetStringValue(x(0)("LName")))
                                 End If
 
                             End If
@@ -86,15 +87,15 @@ Public Class frm_FormMBP1_NewOrUpdate
                     End If
 
 
-                    ' Column order matters elsewhere: index 3 holds item_parent_id, which the
-                    ' Delete key reads, and index 4 holds item_id, which update_ reads.
+                    ' Column order matters elsewhere: index 3 holds the ID, which the Delete key
+                    ' reads, and index 4 holds it again, which update_ reads.
                     sub_item = Me.lvw_FormMBP1_2_Data.Items.Add(fullname)
-                    sub_item.SubItems.Add(UtilHelper.Val(rowup("item_name")))
+                    sub_item.SubItems.Add(UtilHelper.GetStringValue(rowup("Place")))
                     ' A transaction value above zero is shown; zero or less leaves the column
                     ' blank.
-                    sub_item.SubItems.Add(UtilHelper.Val(IIf(UtilHelper.Val(rowup("effective_transfer_transaction")) > 0, UtilHelper.Val(rowup("effective_transfer_transaction")), "")))
-                    sub_item.SubItems.Add(UtilHelper.Val(rowup("item_parent_id")))
-                    sub_item.SubItems.Add(UtilHelper.Val(rowup!item_id))
+                    sub_item.SubItems.Add(UtilHelper.Val(IIf(UtilHelper.Val(rowup("DateOfForm")) > 0, UtilHelper.Val(rowup("DateOfForm")), "")))
+                    sub_item.SubItems.Add(UtilHelper.Val(rowup("ID")))
+                    sub_item.SubItems.Add(UtilHelper.Val(rowup!ID))
 
                 Next
             End If
@@ -150,7 +151,7 @@ Public Class frm_FormMBP1_NewOrUpdate
         If lvw_FormMBP1_2_Data.SelectedItems.Count > 0 Then
 
             f1 = New frm_FormMBP1
-            ' Passes the item_id column as "ID"; new_ passes 0 for the same option.
+            ' Passes the ID column as "ID"; new_ passes 0 for the same option.
             f1.Sendoption("ID", Val(lvw_FormMBP1_2_Data.SelectedItems.Item(0).SubItems(4).Text))
             f1.MdiParent = mdi
             Me.Close()
@@ -224,7 +225,7 @@ Public Class frm_FormMBP1_NewOrUpdate
         If e.KeyCode = Keys.Delete Then
             If lvw_FormMBP1_2_Data.SelectedItems.Count > 0 Then
                 Dim id_row As Integer
-                ' Deletion is keyed on column 3 (item_parent_id), not item_id; VB Val gives 0 for
+                ' Deletion is keyed on column 3 (the ID); VB Val gives 0 for
                 ' non-numeric text, and such rows are skipped.
                 id_row = Val(lvw_FormMBP1_2_Data.SelectedItems.Item(0).SubItems(3).Text)
                 If id_row > 0 Then
