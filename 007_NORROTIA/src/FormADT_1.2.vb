@@ -63,14 +63,14 @@ Partial Public Class FormADT_1
     End Sub
 
     ''' <summary>
-    ''' Controls are filled only when the Data_FormADT_1 table exists and has rows; otherwise
+    ''' Controls are filled only when the FormADT_1 table exists and has rows; otherwise
     ''' they keep their current values. Two-way questions pass both option buttons so that
     ''' either one can be set from the stored value.
     ''' </summary>
     Private Sub LoadFormADT_1Data()
         If _Datadt IsNot Nothing Then
-            If _Datadt.Tables("Data_FormADT_1") IsNot Nothing Then
-                If _Datadt.Tables("Data_FormADT_1").Rows.Count > 0 Then
+            If _Datadt.Tables("FormADT_1") IsNot Nothing Then
+                If _Datadt.Tables("FormADT_1").Rows.Count > 0 Then
                     GetFormADT_1Rdo(lbl24, rdobx23ba, rdobx23bb)
                     GetFormADT_1Rdo(lbl26, rdobx25ba, rdobx25bb)
                     GetFormADT_1Data(lbl28, txtbox27b)
@@ -220,16 +220,16 @@ Partial Public Class FormADT_1
     ''' </summary>
     Private Sub LoadAuditorDetails()
         Dim drw() As DataRow
-        If _Datadt.Tables("") IsNot Nothing Then
-            If _Datadt.Tables("").Rows.Count > 0 Then
+        If _Datadt.Tables("ADT1_AuditorDetails") IsNot Nothing Then
+            If _Datadt.Tables("ADT1_AuditorDetails").Rows.Count > 0 Then
                 For Each dgvRow As DataGridViewRow In dgvAuditorDetails.Rows
-                    drw = _Datadt.Tables("").Select("" & Val(dgvRow.Cells(1).Value))
+                    drw = _Datadt.Tables("ADT1_AuditorDetails").Select("AuditorId=" & Val(dgvRow.Cells(1).Value))
                     If drw.Length > 0 Then
                         dgvRow.Cells(0).Value = True
-                        dgvRow.Cells(2).Value = UtilHelper.NumberToDate(drw(0)(""))
-                        dgvRow.Cells(3).Value = UtilHelper.NumberToDate(drw(0)(""))
-                        dgvRow.Cells(4).Value = Val(drw(0)(""))
-                        dgvRow.Cells(5).Value = IIf(Val(drw(0)("")) = 1, "", "")
+                        dgvRow.Cells(2).Value = UtilHelper.NumberToDate(drw(0)("PeriodForm"))
+                        dgvRow.Cells(3).Value = UtilHelper.NumberToDate(drw(0)("PeriodTo"))
+                        dgvRow.Cells(4).Value = Val(drw(0)("NoofFYear"))
+                        dgvRow.Cells(5).Value = IIf(Val(drw(0)("auditorsection3g")) = 1, "", "No")
                         ' Builds a fresh tenure list for this row from the tenure table, using
                         ' the row's stored Id as MasterID.
                         dgvRow.Cells(7).Tag = GetAudTerureDetaislADT1(CInt(Val(drw(0)("Id"))))

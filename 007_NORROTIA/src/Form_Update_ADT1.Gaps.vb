@@ -3,13 +3,22 @@
 ' function hands back its first argument, and a Sub does nothing.
 Partial Class Form_Update_ADT1
     Friend frmADT1 As FormADT_1
-    Friend sMessageTitle As Object
+    Friend ReadOnly sMessageTitle As String = M_APP_NAME
     Friend Function ValNumber(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
-    Friend frmFinancialStatement As Object
-    Friend Connection_Setting As Object
-    Friend Function GetIndex(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The main window the filing opens in, and the company and year whose filings are listed.
+    Friend ReadOnly Property frmFinancialStatement As Form
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
+    Friend ReadOnly Property Connection_Setting As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
+    Friend Function GetIndex() As Integer
+        Return FinYear
     End Function
 End Class

@@ -55,24 +55,24 @@ Public Class Form_Update_ADT1
         UpdateFormADT1()
     End Sub
     ''' <summary>
-    ''' Clears the list and then adds one item per row. The visible text is iRunning_Number passed
-    ''' through NumberToDate, and the sub-item holds iMaster_ID. If there is no "Table" result, the
-    ''' list is left cleared.
+    ''' Clears the list and then adds one item per filing of the year. The visible text is the day it
+    ''' was saved (DataInput1) passed through NumberToDate, and the sub-item holds its Id. If there is
+    ''' no MasterFormADT_1 result, the list is left cleared.
     ''' </summary>
     Private Sub UpdateGrid()
         xSet_iDaterange = GetIndex()
         Me.lvw_Form2_Data.Items.Clear()
         frm_ADT1 = New FormADT1_BLL
         stDataSet = frm_ADT1.GetMaster_Form_ADT1(Connection_Setting, xSet_iDaterange)
-        If Not stDataSet.Tables("Table") Is Nothing Then
+        If Not stDataSet.Tables("MasterFormADT_1") Is Nothing Then
 
-            If stDataSet.Tables("Table").Rows.Count > 0 Then
+            If stDataSet.Tables("MasterFormADT_1").Rows.Count > 0 Then
                 Dim int64_Running As Decimal
                 Dim Add_Lst_vw As ListViewItem
-                For Each adt As DataRow In stDataSet.Tables("Table").Rows
-                    int64_Running = ValNumber(adt.Item("iRunning_Number"), "Constant")
+                For Each adt As DataRow In stDataSet.Tables("MasterFormADT_1").Rows
+                    int64_Running = ValNumber(adt.Item("DataInput1"), "Constant")
                     Add_Lst_vw = Me.lvw_Form2_Data.Items.Add(NumberToDate(int64_Running))
-                    Add_Lst_vw.SubItems.Add(ValNumber(adt.Item("iMaster_ID"), "Constant"))
+                    Add_Lst_vw.SubItems.Add(ValNumber(adt.Item("Id"), "Constant"))
                 Next
             End If
             Call ValNumber(Me.lvw_Form2_Data)

@@ -779,8 +779,8 @@ Partial Public Class MdiMain
         Me.Cursor = Cursors.WaitCursor
         Dim BLL As New FormADT1_BLL
         Dim ds As Data.DataSet = BLL.GetMaster_Form_ADT1(GetassType, GetBizsno)
-        If Not ds.Tables("ADT1") Is Nothing Then
-            If ds.Tables("ADT1").Rows.Count > 0 Then
+        If Not ds.Tables("MasterFormADT_1") Is Nothing Then
+            If ds.Tables("MasterFormADT_1").Rows.Count > 0 Then
                 Dim frmEdit As Form_Update_ADT1 = New Form_Update_ADT1
                 frmEdit.Sendoption("EDIT")
                 Me.Cursor = Cursors.Default

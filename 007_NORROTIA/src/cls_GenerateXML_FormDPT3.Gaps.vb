@@ -91,7 +91,8 @@ Partial Class cls_GenerateXML_FormDPT3
     Friend CTypeEnum As Object
     Friend SectionMasterID As Object
     Friend TermsID As Object
-    Friend DeclarationXmls As Object
+    ' The declaration every written file opens with.
+    Friend DeclarationXmls As String = "<?xml version=""1.0"" encoding=""utf-8""?>"
     Friend ClosingTagEnd As Object
     Friend gCompanyName As Object
 End Class

@@ -207,7 +207,7 @@ Partial Public Class uc_MdiMain
         Me.Cursor = Cursors.WaitCursor
         Dim objformADT_1_bll As New FormADT1_BLL()
         Dim dsformADT_1 As DataSet
-        dsformADT_1 = objformADT_1_bll.GetMaster_Form_ADT1(CLSCompny.c_CoRegNo, CLSCompny.c_CompId)
+        dsformADT_1 = objformADT_1_bll.GetMaster_Form_ADT1(CLSCompny.c_CoRegNo, FinYear)
         If dsformADT_1.Tables(TBL_FB_Form_ADT_1) IsNot Nothing Then
 
             If dsformADT_1.Tables(TBL_FB_Form_ADT_1).Rows.Count > 0 Then

@@ -20,7 +20,8 @@ Partial Public Class uc_MdiMain
     ' The DPT-3 returns' table, as the data layer's GetMaster_Form_DPT3 names it.
     Private Const TBL_FB_Form_DPT3_DB As String = "Master_Form_DPT3"
     Private Const DPT3_TITLE As String = ""
-    Private Const TBL_FB_Form_ADT_1 As String = ""
+    ' The ADT-1 filings' table, as the data layer's GetMaster_Form_ADT1 names it.
+    Private Const TBL_FB_Form_ADT_1 As String = "MasterFormADT_1"
     Private Const ADT1_TITLE As String = ""
     Private Const TBL_FB_Form18 As String = ""
     Private Const DS_COMPANY_MAS_MODE As Integer = WorkDirectChangeNon

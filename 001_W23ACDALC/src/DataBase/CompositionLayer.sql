@@ -88,9 +88,9 @@ CREATE TABLE [AdminSignInfo] (
 CREATE TABLE [ADT1_AuditorDetails] (
   [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
   [AuditorId] CURRENCY DEFAULT 0,
-  [PeriodForm] DATETIME,
-  [PeriodTo] DATETIME,
-  [NoofFYear] DATETIME,
+  [PeriodForm] TEXT,
+  [PeriodTo] TEXT,
+  [NoofFYear] DOUBLE,
   [auditorsection3g] CURRENCY DEFAULT 0,
   [MasterID] INT DEFAULT 0,
   [FlagN1] CURRENCY DEFAULT 0,
@@ -2730,7 +2730,7 @@ CREATE TABLE [MasterFormADT_1] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagC3] TEXT COLLATE NOCASE,
   [FlagC4] TEXT COLLATE NOCASE,
-  [Financial_Year] TEXT COLLATE NOCASE
+  [Financial_Year] INT GENERATED ALWAYS AS ([FYear]) VIRTUAL
 );
 
 CREATE TABLE [Meetmain_Word] (

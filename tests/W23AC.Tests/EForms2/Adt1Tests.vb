@@ -24,17 +24,69 @@ Namespace EForms2
         End Sub
 
         <Fact>
-        Public Sub Adt1WritesItsXmlForTheYearWorkedOn()
-            Dim f As New FormADT_1
-            f.GetType().GetMethod("SendOption", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {"EDIT", 0})
-            Open(f)
+        Public Sub Adt1SavesItsAnswersAndAuditorShowsThemThroughTheChooserAndWritesItsXml()
+            Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb"))
+                con.Open()
+                Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO AuditorMaster (auditor_name, display_name) VALUES ('R K and Co', 'R K and Co')", con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            Dim launch As Action = Sub() GetType(MdiMain).GetMethod("MnuADT1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            launch()
+            Pump()
+            Dim f = main.MdiChildren.OfType(Of FormADT_1)().Single()
+            m_UnderTest.Add(f)
+            Dim save = Member(Of Button)(f, "adt1_cmdInsert")
+            save.PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Please add the auditor appointed to the list."))
+            Dim reason = Member(Of TextBox)(f, "txtbox27b")
+            Dim grid = Member(Of DataGridView)(f, "grd_AuditorDetails")
+            For Each c As Control In {reason, grid, save}
+                Assert.True(f.ClientRectangle.Contains(c.Bounds) AndAlso c.Width > 0 AndAlso c.Parent Is f, f.ClientRectangle.ToString() & c.Bounds.ToString() & (c.Parent Is f))
+            Next
+            reason.Text = "Board resolution"
+            Member(Of RadioButton)(f, "rdobx23bb").Checked = True
+            Member(Of TextBox)(f, "txtbox47").Text = "Mumbai"
+            grid.Rows.Add(True, 1L, New Date(2023, 4, 1), New Date(2028, 3, 31), "5", "")
+            Member(Of CheckBox)(f, "chk_Asociatia").Checked = True
+            Member(Of CheckBox)(f, "cbo_aie").Checked = True
+            Member(Of TextBox)(f, "rtxt_TxtBdA").Text = "Appointed at the AGM"
+            Member(Of TextBox)(f, "cboaieA").Text = "A"
+            save.PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
+            Assert.Equal("Board resolution", Rows("SELECT DataInput1 FROM FormADT_1 WHERE TagId = 'lbl28'").Rows(0)(0))
+            Assert.Equal(1, Rows("SELECT * FROM ADT1_AuditorDetails WHERE AuditorId = 1").Rows.Count)
+            f.Close()
+
+            launch()
+            Pump()
+            Dim chooser = Application.OpenForms.OfType(Of Form_Update_ADT1)().Single()
+            m_UnderTest.Add(chooser)
+            Dim list = Member(Of ListView)(chooser, "lvw_Form2_Data")
+            list.Items(Assert.Single(list.Items.Cast(Of ListViewItem)).Index).Selected = True
+            Member(Of Button)(chooser, "btn_update").PerformClick()
+            Pump()
+            Dim g = main.MdiChildren.OfType(Of FormADT_1)().Single(Function(x) x IsNot f)
+            m_UnderTest.Add(g)
+            Assert.Equal("Board resolution", Member(Of TextBox)(g, "txtbox27b").Text)
+            Assert.True(Member(Of RadioButton)(g, "rdobx23bb").Checked)
+            Dim shown = Member(Of DataGridView)(g, "grd_AuditorDetails")
+            Assert.Equal(1L, CLng(shown.Rows(0).Cells(1).Value))
+            Assert.Equal(New Date(2028, 3, 31), CDate(shown.Rows(0).Cells(3).Value))
+
             Dim folder = Path.Combine(Application.StartupPath, "XBRLOutput")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
             ' Its XML structure is read under hidden names, so the file holds what they give.
-            Member(Of Button)(f, "tlb_windows").PerformClick()
+            Member(Of Button)(g, "tlb_windows").PerformClick()
             Dim written = Directory.GetFiles(folder).OrderByDescending(Function(x) File.GetLastWriteTime(x)).ToList()
             Assert.Equal(before + 1, written.Count)
             File.Delete(written(0))
+            gg_MdiMain = Nothing
         End Sub
 
         <Fact>

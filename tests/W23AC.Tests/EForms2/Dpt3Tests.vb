@@ -56,7 +56,7 @@ Namespace EForms2
             If File.Exists(xml) Then File.Delete(xml)
             Member(Of TextBox)(g, "txtasof9").Text = "1"
             Pump()
-            Assert.True(File.Exists(xml))
+            Assert.StartsWith("<?xml", File.ReadAllText(xml))
             File.Delete(xml)
             gg_MdiMain = Nothing
         End Sub

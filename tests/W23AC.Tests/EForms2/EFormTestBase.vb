@@ -78,7 +78,9 @@ Namespace EForms2
 
         ''' <summary>A control the screen's designer creates without a name, read from its field.</summary>
         Protected Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T
-            Dim p = form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            Const flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            Dim p = form.GetType().GetProperty(name, flags)
+            If p Is Nothing Then Return DirectCast(form.GetType().GetField(name, flags).GetValue(form), T)
             Return DirectCast(p.GetValue(form), T)
         End Function
 
