@@ -361,30 +361,33 @@ Public Class frm_ACCADT
     End Sub
     ''' <summary>
     ''' Refreshes the preview in three steps. It deletes the earlier temp copy,
-    ''' ClsPrintRtf.LoadRptInFrm writes the template into that name again, and the frame opens it. A
+    ''' ClsPrintRtf.LoadRptInFrm writes the template into that name again in the working folder it
+    ''' writes (PrintformatXBRL\XBRLUsingRegistrationForm), and the frame opens it. A
     ''' failed delete or open is ignored, leaving whatever the frame showed before.
     ''' </summary>
     Private Sub PrintBookMarkSelection()
 
         Dim fileTempNameAuditWord As String = UDFTempicalID + ".DOC"
-        If File.Exists(Application.StartupPath + "\" + fileTempNameAuditWord) Then
+        If File.Exists(Application.StartupPath + "\PrintformatXBRL\XBRLUsingRegistrationForm\" + fileTempNameAuditWord) Then
             Try
-                File.Delete(Application.StartupPath + "\" + fileTempNameAuditWord)
+                File.Delete(Application.StartupPath + "\PrintformatXBRL\XBRLUsingRegistrationForm\" + fileTempNameAuditWord)
             Catch ex As Exception
             End Try
         End If
         Dim objPrintReportDesign As ClsPrintRtf = New ClsPrintRtf()
+        ' The template is read from this form's folder (Reports).
+        objPrintReportDesign.rtfpath = ApplicationPath
         ' Whether the frame opens the file depends on the existence check below, not on this
         ' result.
         Dim fileReportDesign As Boolean = objPrintReportDesign.LoadRptInFrm(SelectBookmark, fileTempNameAuditWord)
-        If File.Exists(Application.StartupPath + "\" + fileTempNameAuditWord) Then
+        If File.Exists(Application.StartupPath + "\PrintformatXBRL\XBRLUsingRegistrationForm\" + fileTempNameAuditWord) Then
             Try
 
                 ' The frame settings are applied again before each Open.
                 SetFrameEnableProperty()
                 AxFramerControl1.SuspendLayout()
 
-                AxFramerControl1.Open(Application.StartupPath + "\" + fileTempNameAuditWord)
+                AxFramerControl1.Open(Application.StartupPath + "\PrintformatXBRL\XBRLUsingRegistrationForm\" + fileTempNameAuditWord)
                 AxFramerControl1.ResumeLayout()
                 TabControl1.SelectedTab = TabPage2
                 AxFramerControl1.Select()

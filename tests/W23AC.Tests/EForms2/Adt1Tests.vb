@@ -90,16 +90,33 @@ Namespace EForms2
         End Sub
 
         <Fact>
-        Public Sub Adt1ChecklistFindsItsShippedTemplates()
-            Dim print As New ClsPrintRtf
-            print.rtfpath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PrintformatXBRL")
-            print.GetBookMarklist("Accountant")
-            print.GetBookMarklist("AppAuditor")
-            Assert.Empty(m_Closed)
-            ' A row is filled by the label in its second cell; the value goes into its last cell.
-            Dim saved = Path.Combine(m_Folder, "filled.rtf")
-            print.AddValueWithCtrl(New Hashtable From {{"Name of the company", "Acme Ltd"}}, Path.Combine(print.rtfpath, "Accountant"), saved)
-            Assert.Contains("CompanyName\cell Acme Ltd\cell", File.ReadAllText(saved))
+        Public Sub Adt1ChecklistAccountantPrintPreviewsItsShippedTemplateAndFillsIt()
+            ' The screens read their templates beside the program that runs them (here the test runner).
+            For Each folder In {"PrintformatXBRL", "Reports"}
+                Directory.CreateDirectory(Path.Combine(Application.StartupPath, folder))
+                For Each t In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
+                    File.Copy(t, Path.Combine(Application.StartupPath, folder, Path.GetFileName(t)), True)
+                Next
+            Next
+            Dim checklist As New Frm_chklist
+            m_UnderTest.Add(checklist)
+            checklist.Show()
+            Field(Of CheckBox)(checklist, "Chk_3").Checked = True
+            Field(Of Button)(checklist, "btn_print").PerformClick()
+            Pump()
+            Assert.DoesNotContain(m_Closed, Function(m) m.Contains("Cannot find the Template"))
+            Dim print = Application.OpenForms.OfType(Of frm_ACCADT)().Single()
+            m_UnderTest.Add(print)
+            Assert.NotNull(Member(Of AxDSOFramer.AxFramerControl)(print, "AxFramerControl1").ActiveDocument)
+            Dim before = Directory.GetFiles(Application.StartupPath, "*.PDF").Length
+            Member(Of Button)(print, "btn_print").PerformClick()
+            Pump()
+            ' The filled copy is made before the save dialog asks where to put it.
+            Dim filled = Directory.GetFiles(Application.StartupPath, "*.PDF")
+            Assert.Equal(before + 1, filled.Length)
+            Dim newest = filled.OrderByDescending(Function(x) File.GetLastWriteTime(x)).First()
+            Assert.Contains("CompanyName", File.ReadAllText(newest))
+            File.Delete(newest)
         End Sub
 
         <Fact>
