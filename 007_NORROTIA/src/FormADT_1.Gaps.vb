@@ -149,7 +149,7 @@ Partial Class FormADT_1
         LoadFormADT_1Data()
         If _Datadt.Tables("ADT1_AuditorDetails") Is Nothing Then Exit Sub
         For Each saved As DataRow In _Datadt.Tables("ADT1_AuditorDetails").Rows
-            adt1_dg1_DataGridView.Rows.Add(False, CLng(saved("AuditorId")))
+            adt1_dg1_DataGridView.Rows.Add(False, CInt(saved("AuditorId")))
         Next
         LoadAuditorDetails()
     End Sub
@@ -175,11 +175,18 @@ End Class
 Partial Class FormADT_1
     Private Delegate Sub adtDelegate()
 
-    ' Run on the UI thread by the load worker (IncarcareDate): the company's auditors to choose from,
-    ' the grid, and the filing opened.
+    ' Run on the UI thread by the load worker (IncarcareDate): the codes of the company's auditors to
+    ' choose from (as the auditor master lists them), the grid, and the filing opened.
     Private Sub adt1_IncLoaderData()
         _Lookupdt = New W23ACBLL.FormADT1_BLL().GetMasterdata(sys_GetId)
-        Column7.DataSource = _Lookupdt.Tables("AuditorMaster")
+        If _Lookupdt.Tables("AuditorMaster") IsNot Nothing Then
+            For Each auditor As DataRow In _Lookupdt.Tables("AuditorMaster").Rows
+                Column7.Items.Add(CInt(auditor("id")))
+            Next
+        End If
+        ' The row for a new entry was made before the list was known: it is made again to offer it.
+        grd_AuditorDetails.AllowUserToAddRows = False
+        grd_AuditorDetails.AllowUserToAddRows = True
         adt1_IncLoaderGrid()
         adt1_IncLoader()
     End Sub
@@ -193,8 +200,7 @@ Partial Class FormADT_1
         dgvAuditorDetails = grd_AuditorDetails
         AudApoinmentFrom = New WebControlCS.GroupDataGridView.CalendarColumn With {.HeaderText = "From"}
         AudApoinmentTo = New WebControlCS.GroupDataGridView.CalendarColumn With {.HeaderText = "To"}
-        Column2.HeaderText = "Appointed" : Column7.HeaderText = "Auditor" : Column6.HeaderText = "Years" : Column4.HeaderText = "Not eligible"
-        Column7.ValueMember = "id" : Column7.DisplayMember = "display_name"
+        Column2.HeaderText = "Appointed" : Column7.HeaderText = "Auditor code" : Column6.HeaderText = "Years" : Column4.HeaderText = "Not eligible"
         Column1.Visible = False : CmbAuditorName.Visible = False
         grd_AuditorDetails.Columns.AddRange(Column2, Column7, AudApoinmentFrom, AudApoinmentTo, Column6, Column4, Column1, CmbAuditorName)
         grd_AuditorDetails.SetBounds(400, 12, 700, 250)

@@ -51,7 +51,7 @@ Namespace EForms2
             reason.Text = "Board resolution"
             Member(Of RadioButton)(f, "rdobx23bb").Checked = True
             Member(Of TextBox)(f, "txtbox47").Text = "Mumbai"
-            grid.Rows.Add(True, 1L, New Date(2023, 4, 1), New Date(2028, 3, 31), "5", "")
+            grid.Rows.Add(True, 1, New Date(2023, 4, 1), New Date(2028, 3, 31), "5", "")
             Member(Of CheckBox)(f, "chk_Asociatia").Checked = True
             Member(Of CheckBox)(f, "cbo_aie").Checked = True
             Member(Of TextBox)(f, "rtxt_TxtBdA").Text = "Appointed at the AGM"
