@@ -473,6 +473,8 @@ Partial Public Class ConClass
                 ' dictionary's enumeration order decides the fill order. The adapter keeps the
                 ' command's parameters, so every query sees the same parameter values.
                 For Each value As String In lstQuery.Keys
+                    ' The group-by fields (ShareAppMaster_DALC.GetDataList) name no table to fill.
+                    If value = clsConstantField.gC_groupbyfields Then Continue For
                     da.SelectCommand.CommandText = CompleteQuery(lstQuery(value), value)
                     Dim i As Integer = da.Fill(ds, value)
                 Next

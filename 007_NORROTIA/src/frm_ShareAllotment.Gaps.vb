@@ -55,11 +55,11 @@ Partial Class frm_ShareAllotment
     ''' <summary>The allotments saved for the share class p1 (its id), with their applicant and serial, in the allotted grid.</summary>
     Private Sub call_dtgrdCapitalDetails(ByVal p1 As Object)
         __ndffc5883aeb580c84ea339b2.Rows.Clear()
-        Dim q As New Dictionary(Of String, String) From {{"Share_Allotment", "SELECT a.*, m.ApplicationNo, m.FirstApplicantName FROM Share_Allotment a LEFT JOIN ShareSchemeApp_Master m ON m.Id = a.ShareAppMasterId WHERE a.Delflag = 0 ORDER BY a.FlagN3"}}
+        Dim q As New Dictionary(Of String, String) From {{"Share_Allotment", "SELECT a.*, m.ApplicationNo, m.ApplicantName FROM Share_Allotment a LEFT JOIN ShareSchemeApp_Master m ON m.Id = a.ShareAppMasterId WHERE a.Delflag = 0 ORDER BY a.FlagN3"}}
         Dim ds As DataSet = New W23ACDALC.BaseDALC(g_sConnstring).GetData(q, BrasatiaException.BrasatiaException.getNewObject())
         If ds Is Nothing OrElse ds.Tables("Share_Allotment") Is Nothing Then Exit Sub
         For Each r As DataRow In ds.Tables("Share_Allotment").Select("AuthcapialMasterId = " & CInt(p1))
-            __ndffc5883aeb580c84ea339b2.Rows.Add(True, NullToValue(r("ApplicationNo"), ""), NullToValue(r("FirstApplicantName"), ""), NullToValue(r("FlagN3"), 0), NullToValue(r("ShareAllotted"), 0))
+            __ndffc5883aeb580c84ea339b2.Rows.Add(True, NullToValue(r("ApplicationNo"), ""), NullToValue(r("ApplicantName"), ""), NullToValue(r("FlagN3"), 0), NullToValue(r("ShareAllotted"), 0))
         Next
     End Sub
     ''' <summary>The applications for the share class p1 (its id) not yet allotted, in the applicant grid; each row's Tag is the allotment the save adds.</summary>
@@ -75,7 +75,7 @@ Partial Class frm_ShareAllotment
             Next
             If allotted Then Continue For
             Dim a As New W23ACEntity.ShareAllotment With {.AuthcapialMasterId = CInt(p1), .ShareAppMasterId = CLng(r("Id")), .ShareAllotted = Val(NullToValue(r("ShareApplied"), ""))}
-            Dim i As Integer = __necabcf9456f655b8133caeb0.Rows.Add(False, NullToValue(r("ApplicationNo"), ""), NullToValue(r("FirstApplicantName"), ""), "", a.ShareAllotted)
+            Dim i As Integer = __necabcf9456f655b8133caeb0.Rows.Add(False, NullToValue(r("ApplicationNo"), ""), NullToValue(r("ApplicantName"), ""), "", a.ShareAllotted)
             __necabcf9456f655b8133caeb0.Rows(i).Tag = a
         Next
     End Sub

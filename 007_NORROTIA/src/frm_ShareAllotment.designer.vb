@@ -1844,6 +1844,13 @@ Partial Class frm_ShareAllotment
             Me.GradientPanel1.Controls.Add(g)
             g.BringToFront()
         Next
+        ' Save, Delete and Create New sit under the grids they act on.
+        Me.btnsave.Location = New System.Drawing.Point(650, 630)
+        Me.btndelete.Location = New System.Drawing.Point(770, 630)
+        Me.btncancel.Location = New System.Drawing.Point(890, 630)
+        For Each b As System.Windows.Forms.Button In {Me.btnsave, Me.btndelete, Me.btncancel}
+            b.BringToFront()
+        Next
 End Sub
     Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
     Friend WithEvents btnCollapseFilter As System.Windows.Forms.Button

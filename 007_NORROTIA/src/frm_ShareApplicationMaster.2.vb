@@ -69,7 +69,6 @@ Partial Public Class frm_ShareApplicationMaster
     ''' here.
     ''' </summary>
     Sub Sendoption(ByVal FrmType As String, ByVal Id As Integer)
-        Dim vflg_ShareAppMas As Integer
         Dim vpub_FormAction As Object
         DisposetheForm(Me)
         vflg_ShareAppMas = Id
@@ -94,7 +93,6 @@ Partial Public Class frm_ShareApplicationMaster
         Dim vflg_IsUpdateMode As Boolean
         Dim vflg_KMOM_ITR_Document_Master As Integer
         Dim vflg_SaveClick As Integer
-        Dim vflg_ShareAppMas As Integer
         Dim vflg_common_ID As Object
         Dim vflg_md_Share_ID As Integer
         Try

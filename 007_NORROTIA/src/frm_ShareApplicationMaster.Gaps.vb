@@ -77,24 +77,47 @@ Partial Class frm_ShareApplicationMaster
     End Sub
     Friend Sub dirList(ParamArray args() As Object)
     End Sub
-    Friend Add_Flag As Object
-    Friend ACTION_EDIT As Object
+    ' The id a new application opens with.
+    Friend Const Add_Flag As Integer = 0
+    ' The application Sendoption opens (set by its public overload, read by the view branch).
+    Private vflg_ShareAppMas As Integer
+    ' The form's actions. An application opened by its id (ACTION_EDIT) is shown by the view branch,
+    ' the one that fills it (FillDetailsOnEditMode).
+    Friend Const ACTION_EDIT As Integer = 2
     Friend tbl_ApplicantMas_DIN As Object
-    Friend ACTION_ADD As Object
+    Friend Const ACTION_ADD As Integer = 1
     Friend CNT_ATAI_1_INTARGE As Object
     Friend CNT_DATATYPE_STRING As Object
     Friend CNT_ATAI_0_INTARGE As Object
     Friend CNT_TBL_PRIORITY_CODE_MASTER As Object
     Friend Sub BindShareApplication(ParamArray args() As Object)
     End Sub
-    Friend Sub LoadApplicantMasterData(ParamArray args() As Object)
+    ' The applicant's row (ApplicantMas1) and its address (Address, by the applicant as master).
+    Friend Sub LoadApplicantMasterData(ByVal ApplicantId As Integer)
+        m_GridDataApplicantMaster = New W23ACDALC.BaseDALC(A1222).GetData(New Dictionary(Of String, String) From {
+            {"ApplicantMas1", "SELECT * FROM ApplicantMaster WHERE Id=" & ApplicantId},
+            {"Address", "SELECT * FROM Address WHERE MasterId=" & ApplicantId}}, BrasatiaException.BrasatiaException.getNewObject())
     End Sub
     Friend Function GetApplicantCategoryName(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend Sub BindDirector(ParamArray args() As Object)
     End Sub
-    Friend Sub BindApplicantDetails(ParamArray args() As Object)
+    ' The applicant's own details and address, from the rows LoadApplicantMasterData read.
+    Friend Sub BindApplicantDetails(ByVal ApplicantId As Integer)
+        Dim applicant As DataRow = m_GridDataApplicantMaster.Tables("ApplicantMas1").Rows(0)
+        txtApplicantName.Text = ReturnValueSingle(applicant("FirstApplicantName")).ToString
+        txtFatherGurdName.Text = ReturnValueSingle(applicant("ApplicantGurdName")).ToString
+        txtPanNo.Text = ReturnValueSingle(applicant("PANNo")).ToString
+        txtGurdname.Text = ReturnValueSingle(applicant("NameofMinorGuard")).ToString
+        If m_GridDataApplicantMaster.Tables("Address").Rows.Count = 0 Then Return
+        Dim address As DataRow = m_GridDataApplicantMaster.Tables("Address").Rows(0)
+        txtAppadd1.Text = ReturnValueSingle(address("Line1")).ToString
+        txtAppadd2.Text = ReturnValueSingle(address("Line2")).ToString
+        txtArea.Text = ReturnValueSingle(address("City")).ToString
+        cml_District.Text = ReturnValueSingle(address("District")).ToString
+        txtpin.Text = ReturnValueSingle(address("Pin")).ToString
+        txtTeletxt.Text = ReturnValueSingle(address("Phone")).ToString
     End Sub
     Friend bbb As Object
     Friend indexss As Object
@@ -109,15 +132,17 @@ Partial Class frm_ShareApplicationMaster
     End Sub
     Friend Sub Construct_Search_Grid(ParamArray args() As Object)
     End Sub
-    Friend ACTION_VIEW As Object
-    Friend Sub FillDetailsOnEditMode(ParamArray args() As Object)
+    Friend Const ACTION_VIEW As Integer = ACTION_EDIT
+    ' A stored application opened: the routine that fills the screen from it.
+    Friend Sub FillDetailsOnEditMode(ByVal ShareApplicationId As Integer)
+        bindShareAppMaster_New(ShareApplicationId)
     End Sub
-    Friend ACTION_SAVE_DRAFT As Object
+    Friend Const ACTION_SAVE_DRAFT As Integer = 3
     Friend vconst_SaveAsDraft As Object
-    Friend ACTION_SAVE As Object
+    Friend Const ACTION_SAVE As Integer = 4
     Friend vconst_SaveMode As Object
-    Friend ACTION_CANCEL As Object
-    Friend ACTION_CLOSE As Object
+    Friend Const ACTION_CANCEL As Integer = 5
+    Friend Const ACTION_CLOSE As Integer = 6
     Friend Sub CmpName_Show_For_Company_Detail(ParamArray args() As Object)
     End Sub
     Friend cmb_CompanyCategory As New WebControl.WebCombo
@@ -169,12 +194,39 @@ Partial Class frm_ShareApplicationMaster
     Friend CNT_ITEM_CELL_PRIORITY_COUNTRY_NAME As Object
     Friend Sub ShowShareApplicationList(ParamArray args() As Object)
     End Sub
-    Friend Sub LoadShareApplicationData(ParamArray args() As Object)
+    ' The stored application (ShareApplicantMas1) opened by its id.
+    Friend Sub LoadShareApplicationData(ByVal ShareApplicationId As Integer)
+        dsShareApplicationDetails = New W23ACDALC.BaseDALC(A1222).GetData(New Dictionary(Of String, String) From {
+            {"ShareApplicantMas1", "SELECT * FROM ShareApplicationMaster WHERE Id=" & ShareApplicationId}}, BrasatiaException.BrasatiaException.getNewObject())
     End Sub
-    Friend Function GetDirectorMasId(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The director the applicant was taken from (0 for any other applicant).
+    Friend Function GetDirectorMasId(ByVal ApplicantId As Integer) As Integer
+        Return CInt(Val(ReturnValueSingle(m_GridDataApplicantMaster.Tables("ApplicantMas1").Rows(0)("DirectorMasId"), 0)))
     End Function
-    Friend Sub BindShareApplicationDetails(ParamArray args() As Object)
+    ' The application's own details, from the row LoadShareApplicationData read.
+    Friend Sub BindShareApplicationDetails(ByVal ShareApplicationId As Integer)
+        Dim row As DataRow = dsShareApplicationDetails.Tables("ShareApplicantMas1").Rows(0)
+        txtApplicationNo.Text = ReturnValueSingle(row("ApplicationNo")).ToString
+        For Each d As KeyValuePair(Of DateTimePicker, String) In {New KeyValuePair(Of DateTimePicker, String)(dateapplication, "ApplcationDate"), New KeyValuePair(Of DateTimePicker, String)(dateofNomination, "DateofNomination")}
+            Dim stored As Long = CLng(Val(ReturnValueSingle(row(d.Value), 0)))
+            d.Key.Checked = stored > 0
+            If stored > 0 Then d.Key.Value = UtilHelper.NumberToDate(stored)
+        Next
+        optJointApply.Checked = CInt(Val(ReturnValueSingle(row("IsJointApplicant"), 0))) = 1
+        optJointNo.Checked = Not optJointApply.Checked
+        txtJointName.Text = ReturnValueSingle(row("JointApplicantName")).ToString
+        txtNominee.Text = ReturnValueSingle(row("NameofNominee")).ToString
+        txtNomineeAdd.Text = ReturnValueSingle(row("AddressofNominee")).ToString
+        txtDPNo.Text = ReturnValueSingle(row("DPNo")).ToString
+        txtCustomeId.Text = ReturnValueSingle(row("CustomerId")).ToString
+        cmlcategoryofshare.SelectedIndex = cmlcategoryofshare.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) Val(x) = Val(ReturnValueSingle(row("Categoryofshares"), 0)))
+        txtSharesApplied.Text = ReturnValueSingle(row("ShareApplied")).ToString
+        txtPremium.Text = ReturnValueSingle(row("SAppl_Amt_Premi")).ToString
+        txtAmtPayable.Text = ReturnValueSingle(row("SAppl_Amt_Pable")).ToString
+        txtAmtPaid.Text = ReturnValueSingle(row("SAppl_Amt_Paid")).ToString
+        txtAmtDue.Text = ReturnValueSingle(row("SAppl_Amt_Due")).ToString
+        ' A save of the opened application keeps its serial.
+        m_ShareAppRowserial = CInt(Val(ReturnValueSingle(row("SApl_RowSerial"), 0)))
     End Sub
     Friend bba As Object
     Friend Sub LoadCompanyList(ParamArray args() As Object)

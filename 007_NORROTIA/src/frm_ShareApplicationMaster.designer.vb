@@ -970,7 +970,48 @@ Partial Class frm_ShareApplicationMaster
         Me.Controls.Add(Me.txtBankName)
         Me.cboShareClass = New WebControl.WebCombo()
         Me.Controls.Add(Me.cboShareClass)
+        PlaceApplication()
         Me.ResumeLayout(False)
+    End Sub
+
+    ''' <summary>
+    ''' The applicant's and the application's inputs the save reads, each beside its label on a
+    ''' scrolling page over the form, with Save below them.
+    ''' </summary>
+    Private Sub PlaceApplication()
+        Dim page As New System.Windows.Forms.Panel With {.Dock = System.Windows.Forms.DockStyle.Fill, .AutoScroll = True}
+        Me.Controls.Add(page)
+        page.BringToFront()
+        Me.ClientSize = New System.Drawing.Size(960, 480)
+        Dim captions() As String = {"Applicant name", "Father's / guardian's name", "Unique identification no.", "PAN", "CIN", "Address line 1", "Address line 2", "City / area", "District", "PIN", "Phone", "Joint application", "Joint applicant's name",
+                                    "Application no.", "Date of application", "Class of shares", "Shares applied for", "Premium", "Amount payable", "Amount paid", "Amount due", "Nominee", "Date of nomination", "Nominee's address", "DP no.", "Customer id"}
+        Dim inputs()() As System.Windows.Forms.Control = {({txtApplicantName}), ({txtFatherGurdName}), ({txtUniqueid}), ({txtPanNo}), ({txtCIN}), ({txtAppadd1}), ({txtAppadd2}), ({txtArea}), ({cml_District}), ({txtpin}), ({txtTeletxt}), ({optJointApply, optJointNo}), ({txtJointName}),
+                                                          ({txtApplicationNo}), ({dateapplication}), ({cmlcategoryofshare}), ({txtSharesApplied}), ({txtPremium}), ({txtAmtPayable}), ({txtAmtPaid}), ({txtAmtDue}), ({txtNominee}), ({dateofNomination}), ({txtNomineeAdd}), ({txtDPNo}), ({txtCustomeId})}
+        optJointApply.Text = "Yes"
+        optJointNo.Text = "No"
+        For Each d As System.Windows.Forms.DateTimePicker In {dateapplication, dateofNomination}
+            d.ShowCheckBox = True
+            d.Checked = False
+            d.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+            d.CustomFormat = "dd/MM/yyyy"
+        Next
+        ' Two columns of thirteen rows: the applicant on the left, the application on the right.
+        For i As Integer = 0 To captions.Length - 1
+            Dim x As Integer = 10 + (i \ 13) * 470, y As Integer = 12 + (i Mod 13) * 30
+            page.Controls.Add(New System.Windows.Forms.Label With {.AutoSize = True, .Location = New System.Drawing.Point(x, y + 3), .Text = captions(i)})
+            Dim left As Integer = x + 170
+            For Each c As System.Windows.Forms.Control In inputs(i)
+                c.Location = New System.Drawing.Point(left, y)
+                c.Size = New System.Drawing.Size(If(inputs(i).Length > 1, 60, 260), 22)
+                c.TabIndex = i
+                page.Controls.Add(c)
+                left += c.Width + 10
+            Next
+        Next
+        ButtonCustom1.Text = "Save"
+        ButtonCustom1.Location = New System.Drawing.Point(650, 12 + 13 * 30)
+        ButtonCustom1.Size = New System.Drawing.Size(100, 26)
+        page.Controls.Add(ButtonCustom1)
     End Sub
     Friend WithEvents cmbAllotmentList As WebControl.WebCombo
     Friend WithEvents cmbModeDetails As WebControl.WebCombo

@@ -45,7 +45,7 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
         dsDataSet = New DataSet()
         objsaBLL = New W23ACBLL.ShareAppMas_BLL
 
-        ' The result is expected to hold a "ShareApplicationMaster" table; without it,
+        ' The result is expected to hold a "ShareSchemeApp_Master" table; without it,
         ' BindListValues leaves the list empty.
         dsDataSet = objsaBLL.GetDatalist(m_Union, objBrasatiaException)
 
@@ -69,7 +69,7 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
         End If
         _dsGetCaptionTitle = New System.Data.DataSet
 
-        ' The "AuthCapital" table loaded here is the lookup source for GetFirstDetails and
+        ' The "WEBTB_Issued_Capital_Master" table loaded here is the lookup source for GetFirstDetails and
         ' GetFirstName.
         _dsGetCaptionTitle = objautBLL.GetDataList(m_Union, objBrasatiaException)
 
@@ -201,8 +201,8 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
 
         If Not dsDataSet Is Nothing Then
             If dsDataSet.Tables.Count > 0 Then
-                If Not dsDataSet.Tables("ShareApplicationMaster") Is Nothing Then
-                    For Each dr As DataRow In dsDataSet.Tables("ShareApplicationMaster").Rows
+                If Not dsDataSet.Tables("ShareSchemeApp_Master") Is Nothing Then
+                    For Each dr As DataRow In dsDataSet.Tables("ShareSchemeApp_Master").Rows
                         Dim item As ListViewItem = listShareApplicationMaster.Items.Add(NullToValue(dr("idShareApplicationMaster"), "0"))
                         item.SubItems.Add(getStr(dr("F96TF262")))
                         Dim strFirstName As String = String.Empty
@@ -283,8 +283,8 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
     Private Function GetFirstDetails(ByVal AuthCapid As Integer) As Integer
         Dim fname As Integer
         If Not _dsGetCaptionTitle Is Nothing Then
-            If Not _dsGetCaptionTitle.Tables("AuthCapital") Is Nothing Then
-                Dim drCaptionTitle() As System.Data.DataRow = _dsGetCaptionTitle.Tables("AuthCapital").Select("idAuthCapital = " & AuthCapid)
+            If Not _dsGetCaptionTitle.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then
+                Dim drCaptionTitle() As System.Data.DataRow = _dsGetCaptionTitle.Tables("WEBTB_Issued_Capital_Master").Select("idAuthCapital = " & AuthCapid)
                 If drCaptionTitle.Length > 0 Then
                     fname = CInt(drCaptionTitle(0).Item("F2F2TF0"))
 
@@ -301,8 +301,8 @@ Public Class frm_ShareApplicationMaster_NewOrUpdate
     Private Function GetFirstName(ByVal AuthCapid As Integer) As String
         Dim fname As String
         If Not _dsGetCaptionTitle Is Nothing Then
-            If Not _dsGetCaptionTitle.Tables("AuthCapital") Is Nothing Then
-                Dim drCaptionTitle() As System.Data.DataRow = _dsGetCaptionTitle.Tables("AuthCapital").Select("idAuthCapital = " & AuthCapid)
+            If Not _dsGetCaptionTitle.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then
+                Dim drCaptionTitle() As System.Data.DataRow = _dsGetCaptionTitle.Tables("WEBTB_Issued_Capital_Master").Select("idAuthCapital = " & AuthCapid)
                 If drCaptionTitle.Length > 0 Then
                     fname = CStr(drCaptionTitle(0).Item("F2F2TF1"))
 

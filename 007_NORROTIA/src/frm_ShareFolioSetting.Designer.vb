@@ -158,7 +158,7 @@ Partial Class frm_ShareFolioSetting
         Me.txt_ShareDistinctiveNo.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_ShareDistinctiveNo.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_ShareDistinctiveNo.ListView = Nothing
-        Me.txt_ShareDistinctiveNo.Location = New System.Drawing.Point(13, 305)
+        Me.txt_ShareDistinctiveNo.Location = New System.Drawing.Point(168, 207)
         Me.txt_ShareDistinctiveNo.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_ShareDistinctiveNo.MandatoryField = False
         Me.txt_ShareDistinctiveNo.Max = CType(0, Long)
@@ -172,14 +172,14 @@ Partial Class frm_ShareFolioSetting
         Me.txt_ShareDistinctiveNo.SearchColumnIndex = 0
         Me.txt_ShareDistinctiveNo.ShowHelp = False
         Me.txt_ShareDistinctiveNo.ShowMessage = True
-        Me.txt_ShareDistinctiveNo.Size = New System.Drawing.Size(443, 22)
+        Me.txt_ShareDistinctiveNo.Size = New System.Drawing.Size(385, 22)
         Me.txt_ShareDistinctiveNo.TabIndex = 57
         '
         'Label5
         '
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(468, 113)
+        Me.Label5.Location = New System.Drawing.Point(60, 72)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(81, 16)
         Me.Label5.TabIndex = 27
@@ -316,12 +316,12 @@ Partial Class frm_ShareFolioSetting
         Me.Label13.AutoSize = True
         Me.Label13.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label13.ForeColor = System.Drawing.Color.Red
-        Me.Label13.Location = New System.Drawing.Point(317, 172)
+        Me.Label13.Location = New System.Drawing.Point(40, 176)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(127, 16)
         Me.Label13.TabIndex = 57
         Me.Label13.Tag = "*"
-        Me.Label13.Text = "Description"
+        Me.Label13.Text = "Certificate No."
         Me.Label13.UseWaitCursor = True
         '
         'Label12
@@ -329,12 +329,12 @@ Partial Class frm_ShareFolioSetting
         Me.Label12.AutoSize = True
         Me.Label12.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.Color.Red
-        Me.Label12.Location = New System.Drawing.Point(155, 225)
+        Me.Label12.Location = New System.Drawing.Point(40, 210)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(256, 16)
         Me.Label12.TabIndex = 27
         Me.Label12.Tag = "*"
-        Me.Label12.Text = "Description"
+        Me.Label12.Text = "Distinctive No."
         Me.Label12.UseWaitCursor = True
         '
         'Label15
@@ -342,7 +342,7 @@ Partial Class frm_ShareFolioSetting
         Me.Label15.AutoSize = True
         Me.Label15.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label15.ForeColor = System.Drawing.Color.Red
-        Me.Label15.Location = New System.Drawing.Point(448, 37)
+        Me.Label15.Location = New System.Drawing.Point(60, 107)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(101, 16)
         Me.Label15.TabIndex = 23

@@ -45,7 +45,7 @@ Public Class frm_ShareFolioSetting
 
     ''' <summary>
     ''' Every authorised-capital row, unfiltered; AuthCapisEvent picks the row for the current id
-    ''' from the "Authorized_Capital_Master" table.
+    ''' from the "WEBTB_Issued_Capital_Master" table.
     ''' </summary>
     Dim AuthCapList As System.Data.DataSet
     Dim CheckPkId As String = String.Empty
@@ -193,20 +193,20 @@ Public Class frm_ShareFolioSetting
 
         If Not AuthCapList Is Nothing Then
 
-            If Not AuthCapList.Tables("Authorized_Capital_Master") Is Nothing Then
+            If Not AuthCapList.Tables("WEBTB_Issued_Capital_Master") Is Nothing Then
 
                 'Initialise the new array
-                Dim reader() As DataRow = AuthCapList.Tables("Authorized_Capital_Master").Select("id=" & nPrimId)
+                Dim reader() As DataRow = AuthCapList.Tables("WEBTB_Issued_Capital_Master").Select("id=" & nPrimId)
 
                 ' Only the first matching master row is used; if no row matches, both read-only
                 ' boxes stay empty.
                 If reader.Length > 0 Then
 
-                    ' The numeric category becomes a label; for example, a CatOfShare of 2 shows
+                    ' The numeric category becomes a label; for example, a shrtype of 2 shows
                     ' "Preference Share Capital". txt_TypeOfShare gets this label and
                     ' txt_CatOfShare gets the description.
-                    txt_TypeOfShare.Text = AuthCapstr(reader(0)("CatOfShare"))
-                    txt_CatOfShare.Text = NullToStr(reader(0)("Desc"))
+                    txt_TypeOfShare.Text = AuthCapstr(reader(0)("shrtype"))
+                    txt_CatOfShare.Text = NullToStr(reader(0)("shrclassname"))
 
                 End If
 
@@ -216,6 +216,9 @@ Public Class frm_ShareFolioSetting
         End If
 
         'init share folio setting
+        ' The setting id the callers pass (1) names no row of its own: only a row found for the
+        ' class below is updated, otherwise the setting goes in as new.
+        SSettingId = 0
         If Not AuthCapisEventDs Is Nothing Then
 
             If Not AuthCapisEventDs.Tables("Share_Folio_Setting") Is Nothing Then
@@ -239,7 +242,7 @@ Public Class frm_ShareFolioSetting
                     ' The meeting date is stored as a number. A value of zero or less leaves the
                     ' picker unchecked, and FormValidation blocks saving until the user ticks it.
                     If MeetingDate > 0 Then
-                        dtp_MeetingDate.Value = UtilHelper.NumberToDate(MeetingDate).ToString("dd/MM/yyyy")
+                        dtp_MeetingDate.Value = UtilHelper.NumberToDate(MeetingDate)
                         dtp_MeetingDate.Checked = True
                     Else
                         dtp_MeetingDate.Checked = False

@@ -5130,10 +5130,16 @@ ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;
 -- Registers
 -- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
--- and the total as totalnominalvalue.
-CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue] FROM [AuthCapitalMaster];
--- The share application list and its count read the saved applications as ShareSchemeApp_Master.
-CREATE VIEW [ShareSchemeApp_Master] AS SELECT * FROM [ShareApplicationMaster];
+-- and the total as totalnominalvalue; the application chooser looks a class up as idAuthCapital,
+-- its type as F2F2TF0 and its name as F2F2TF1.
+CREATE VIEW [Captialmaster] AS SELECT *, [shrclassname] AS [txt_captial_master], [totalamount] AS [totalnominalvalue], [Id] AS [idAuthCapital], [shrtype] AS [F2F2TF0], [shrclassname] AS [F2F2TF1] FROM [AuthCapitalMaster];
+-- The share application list and its count read the saved applications as ShareSchemeApp_Master, with
+-- the applicant's name (ApplicantName, kept in ApplicantMaster); the chooser (frm_ShareApplicationMaster_NewOrUpdate)
+-- reads the id, applicant, class, shares applied, date, CIN and application no. under its own names.
+CREATE VIEW [ShareSchemeApp_Master] AS SELECT s.*, COALESCE(NULLIF(s.[FirstApplicantName], ''), a.[FirstApplicantName]) AS [ApplicantName],
+  s.[Id] AS [idShareApplicationMaster], COALESCE(NULLIF(s.[FirstApplicantName], ''), a.[FirstApplicantName]) AS [F96TF262], s.[Categoryofshares] AS [F13F12F2],
+  s.[ShareApplied] AS [F13F164], s.[ApplcationDate] AS [F13F141], a.[CIN] AS [F13F16], s.[ApplicationNo] AS [F13F636]
+  FROM [ShareApplicationMaster] s LEFT JOIN [ApplicantMaster] a ON a.[Id] = s.[ApplicantMasterId];
 -- The SH-2 register is read as SH_2: the saved Form_SH2 rows, their folio and serial under the list's
 -- names and the issue date as the period's InvoiceDate.
 CREATE VIEW [SH_2] AS SELECT *, [Folio_No] AS [folio_number], [S_No] AS [sr_no], [Date_of_Issue] AS [InvoiceDate] FROM [Form_SH2];

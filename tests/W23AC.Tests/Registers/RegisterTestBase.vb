@@ -80,5 +80,120 @@ Namespace Registers
                 Application.DoEvents()
             Next
         End Sub
+
+        ''' <summary>A screen opened in a main window the size of a 1280x1024 screen, as its launcher opens it.</summary>
+        Protected Function OpenChild(Of T As Form)(ByVal frm As T) As T
+            Dim parent As New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(1280, 1024)}
+            UnderTest.Add(parent)
+            UnderTest.Add(frm)
+            parent.Show()
+            frm.MdiParent = parent
+            Return frm
+        End Function
+
+        ''' <summary>A control a user reaches: shown, with a size, inside each container up to its form (or in one that scrolls).</summary>
+        Protected Shared Sub AssertPlaced(ByVal c As Control)
+            Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0, c.Name & " is not shown")
+            Do Until TypeOf c Is Form
+                Dim scrolls As Boolean = TypeOf c.Parent Is ScrollableControl AndAlso DirectCast(c.Parent, ScrollableControl).AutoScroll
+                Assert.True(scrolls OrElse c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " lies outside " & c.Parent.Name)
+                c = c.Parent
+            Loop
+        End Sub
+
+        ''' <summary>A share class saved on the authorised capital screen, which stays open.</summary>
+        Protected Function SaveClassOnScreen(ByVal name As String) As frm_AuthorisedCapital
+            Dim frm = OpenChild(New frm_AuthorisedCapital)
+            frm.Sendoption()
+            frm.Show()
+            Pump()
+            Field(Of WebControl.WebTextBox)(frm, "txt_CategoryofShare").Text = name
+            Field(Of WebControl.WebCombo)(frm, "cmb_Typeofshares").SelectedIndex = 1
+            Field(Of WebControl.WebCombo)(frm, "cmb_SubTypeEquityShare").SelectedIndex = 1
+            Field(Of DateTimePicker)(frm, "dtp_MeetingDate").Checked = True
+            Field(Of WebControl.WebTextBox)(frm, "txt_Noofshares").Text = "1000"
+            Field(Of WebControl.WebTextBox)(frm, "txt_NominalValue").Text = "10"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Return frm
+        End Function
+
+        ''' <summary>Share Folio Setting pressed on the class's screen (its button, or the list's menu if menu is set): fill works in its dialog, which is then closed.</summary>
+        Protected Sub OnFolioSetting(ByVal capital As frm_AuthorisedCapital, ByVal fill As Action(Of frm_ShareFolioSetting), Optional ByVal menu As Boolean = False)
+            Dim answer As New Timer With {.Interval = 100}
+            Dim failed As Exception = Nothing
+            AddHandler answer.Tick, Sub()
+                                        Dim dialog = Application.OpenForms.OfType(Of frm_ShareFolioSetting)().FirstOrDefault(Function(f) f.Visible)
+                                        If dialog Is Nothing Then Return
+                                        answer.Stop()
+                                        UnderTest.Add(dialog)
+                                        m_Closer.Start()
+                                        Try
+                                            fill(dialog)
+                                        Catch ex As Exception
+                                            failed = ex
+                                        End Try
+                                        Field(Of Button)(dialog, "btn_Close").PerformClick()
+                                    End Sub
+            ' The closer would close the dialog too: it waits until the dialog is taken.
+            m_Closer.Stop()
+            answer.Start()
+            Dim seen As Integer = UnderTest.Count
+            If menu Then Member(Of ToolStripMenuItem)(capital, "ShareFolioSetting").PerformClick() Else Field(Of Button)(capital, "btn_ShareSetting").PerformClick()
+            answer.Dispose()
+            Assert.True(UnderTest.Count > seen, "No folio setting dialog")
+            m_Closer.Start()
+            If failed IsNot Nothing Then Throw New Exception("In the folio setting dialog", failed)
+        End Sub
+
+        ''' <summary>Folio, certificate and distinctive numbers typed in the folio setting dialog, and saved.</summary>
+        Protected Shared Sub SetFolio(ByVal dialog As frm_ShareFolioSetting, ByVal folio As String, ByVal certificate As String, ByVal distinctive As String)
+            Field(Of DateTimePicker)(dialog, "dtp_MeetingDate").Checked = True
+            Field(Of WebControl.WebTextBox)(dialog, "txt_ShareFolioNo").Text = folio
+            Field(Of WebControl.WebTextBox)(dialog, "txt_ShareCertificateNo").Text = certificate
+            Field(Of WebControl.WebTextBox)(dialog, "txt_ShareDistinctiveNo").Text = distinctive
+            Field(Of Button)(dialog, "btn_save").PerformClick()
+        End Sub
+
+        ''' <summary>A share application typed on the new application screen and saved; amounts are payable, paid and due.</summary>
+        Protected Function ApplyOnScreen(ByVal name As String, ByVal number As String, ByVal shares As String, ParamArray amounts() As String) As frm_ShareApplicationMaster
+            Dim frm = OpenChild(New frm_ShareApplicationMaster)
+            frm.Sendoption("", 0)
+            frm.Show()
+            Pump()
+            Member(Of WebControl.WebTextBox)(frm, "txtApplicantName").Text = name
+            Member(Of WebControl.WebTextBox)(frm, "txtUniqueid").Text = "U-" & number
+            Member(Of WebControl.WebTextBox)(frm, "txtApplicationNo").Text = number
+            Member(Of WebControl.WebCombo)(frm, "cmlcategoryofshare").SelectedIndex = 0
+            Member(Of WebControl.WebTextBox)(frm, "txtSharesApplied").Text = shares
+            For i As Integer = 0 To amounts.Length - 1
+                Member(Of WebControl.WebTextBox)(frm, {"txtAmtPayable", "txtAmtPaid", "txtAmtDue"}(i)).Text = amounts(i)
+            Next
+            Member(Of Button)(frm, "ButtonCustom1").PerformClick()
+            Pump()
+            Return frm
+        End Function
+
+        ''' <summary>The first class's applications all ticked on the new allotment screen and allotted in one board meeting.</summary>
+        Protected Function AllotOnScreen(ByVal meeting As String) As frm_ShareAllotment
+            Dim frm = OpenChild(New frm_ShareAllotment)
+            frm.Sendoption(CommonConstants.AllotformNew, 0)
+            frm.Show()
+            Pump()
+            Member(Of WebControl.WebCombo)(frm, "__n4d7b3ef7300acf70c892d832").SelectedIndex = 0
+            Dim total As Double = 0
+            For Each row As DataGridViewRow In Member(Of DataGridView)(frm, "__necabcf9456f655b8133caeb0").Rows
+                row.Cells(0).Value = True
+                total += CDbl(row.Cells(4).Value)
+            Next
+            Member(Of WebControl.WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = meeting
+            Member(Of DateTimePicker)(frm, "__nef6cbd2161eaea7943ce8693").Checked = True
+            Member(Of DateTimePicker)(frm, "__nf299791cddd3d6664f667084").Checked = True
+            Member(Of WebControl.WebTextBox)(frm, "__nf9535535516e208e35e9c0e7").Text = CStr(total)
+            Member(Of WebControl.WebTextBox)(frm, "__n1f18d650d205d71d934c3646").Text = CStr(total)
+            Member(Of Button)(frm, "btnsave").PerformClick()
+            Pump()
+            Return frm
+        End Function
     End Class
 End Namespace

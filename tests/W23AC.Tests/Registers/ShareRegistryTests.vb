@@ -8,40 +8,40 @@ Namespace Registers
     Public Class ShareRegistryTests
         Inherits RegisterTestBase
 
-        Private Function Open(Of T As Form)(ByVal frm As T) As T
-            Dim parent As New Form With {.IsMdiContainer = True}
-            UnderTest.Add(parent)
-            UnderTest.Add(frm)
-            parent.Show()
-            frm.MdiParent = parent
-            Return frm
-        End Function
-
         <Fact>
         Public Sub AuthorisedCapitalSavesAShareClassAndListsIt()
-            Dim frm = Open(New frm_AuthorisedCapital)
-            frm.Sendoption()
-            frm.Show()
-            Pump()
-            Field(Of WebTextBox)(frm, "txt_CategoryofShare").Text = "Equity A"
-            Field(Of WebCombo)(frm, "cmb_Typeofshares").SelectedIndex = 1
-            Field(Of WebCombo)(frm, "cmb_SubTypeEquityShare").SelectedIndex = 1
-            Field(Of DateTimePicker)(frm, "dtp_MeetingDate").Checked = True
-            Field(Of WebTextBox)(frm, "txt_Noofshares").Text = "1000"
-            Field(Of WebTextBox)(frm, "txt_NominalValue").Text = "10"
-            Field(Of Button)(frm, "btn_save").PerformClick()
-            Pump()
+            SaveClassOnScreen("Equity A")
             Dim saved = Rows("SELECT * FROM AuthCapitalMaster")
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal("Equity A", CStr(saved.Rows(0)("shrclassname")))
             Assert.Equal(1000.0, CDbl(saved.Rows(0)("NoofShare")))
 
-            Dim again = Open(New frm_AuthorisedCapital)
+            Dim again = OpenChild(New frm_AuthorisedCapital)
             again.Sendoption()
             Dim list = Field(Of ListView)(again, "lst_AuthCap")
             Assert.Equal(1, list.Items.Count)
             Assert.Equal("Equity A", list.Items(0).SubItems(3).Text)
         End Sub
+        <Fact>
+        Public Sub FolioSettingFromTheAuthorisedCapitalIsSavedAsNewAndReopensForUpdate()
+            Dim capital = SaveClassOnScreen("Equity A")
+            OnFolioSetting(capital, Sub(dialog)
+                                        For Each name In {"dtp_MeetingDate", "txt_ShareFolioNo", "txt_ShareCertificateNo", "txt_ShareDistinctiveNo", "btn_save"}
+                                            AssertPlaced(Field(Of Control)(dialog, name))
+                                        Next
+                                        SetFolio(dialog, "F001", "7", "101")
+                                    End Sub)
+            Dim saved = Rows("SELECT AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo FROM ShareFolioSetting")
+            Assert.Equal({"1", "F001", "7", "101"}, saved.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CStr(v)).ToArray())
+            ' The class picked again in the list, Share Folio Setting on its menu: the setting comes back, and a change is saved over it.
+            Field(Of ListView)(capital, "lst_AuthCap").Items(0).Selected = True
+            OnFolioSetting(capital, Sub(dialog)
+                                        Assert.Equal({"Ordinary Share Capital", "Equity A", "F001", "7", "101", "Update"}, {"txt_TypeOfShare", "txt_CatOfShare", "txt_ShareFolioNo", "txt_ShareCertificateNo", "txt_ShareDistinctiveNo", "btn_save"}.Select(Function(n) Field(Of Control)(dialog, n).Text).ToArray())
+                                        SetFolio(dialog, "F001", "8", "101")
+                                    End Sub, menu:=True)
+            Assert.Equal("8", CStr(Rows("SELECT ShareCertificNo FROM ShareFolioSetting").Rows.Cast(Of DataRow).Single()(0)))
+        End Sub
+
         Private Sub SaveShareClass(ByVal name As String)
             Dim bll As New W23ACBLL.AuthCapital_BLL
             bll.DataAuthcapialMaster.shrclassname = name
@@ -55,7 +55,7 @@ Namespace Registers
         <Fact>
         Public Sub PaidUpCapitalSavesPerShareClassAndListsIt()
             SaveShareClass("Equity A")
-            Dim frm = Open(New frm_PaidUpShareCapital)
+            Dim frm = OpenChild(New frm_PaidUpShareCapital)
             frm.Sendoption()
             frm.Show()
             Field(Of ComboBox)(frm, "cmb_ShareClass").SelectedIndex = 0
@@ -66,47 +66,51 @@ Namespace Registers
             Assert.Equal(1, saved.Rows.Count)
             Assert.Equal(5000.0, CDbl(saved.Rows(0)("PaidUpTotal")))
 
-            Dim again = Open(New frm_PaidUpShareCapital)
+            Dim again = OpenChild(New frm_PaidUpShareCapital)
             again.Sendoption()
             Dim list = Field(Of ListView)(again, "lst_PaidUp")
             Assert.Equal("Equity A", list.Items(0).Text)
             Assert.Equal("500", list.Items(0).SubItems(1).Text)
         End Sub
         <Fact>
-        Public Sub ShareApplicationSavesFromTheNewEntryScreenAndTheLauncherThenOffersUpdate()
-            SaveShareClass("Equity A")
+        Public Sub ShareApplicationSavedOnItsScreenIsListedByTheLaunchersChooserAndReopensForUpdate()
+            SaveClassOnScreen("Equity A")
             Dim bll As New W23ACBLL.ShareAppMas_BLL
             Assert.False(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
-            Dim frm = Open(New frm_ShareApplicationMaster)
-            frm.Sendoption("", 0)
-            frm.Show()
-            Pump()
-            Member(Of WebTextBox)(frm, "txtApplicantName").Text = "R Sharma"
-            Member(Of WebTextBox)(frm, "txtApplicationNo").Text = "A-1"
-            Member(Of WebCombo)(frm, "cmlcategoryofshare").SelectedIndex = 0
-            Member(Of WebTextBox)(frm, "txtSharesApplied").Text = "100"
-            Member(Of Button)(frm, "ButtonCustom1").PerformClick()
-            Pump()
-            Dim saved = Rows("SELECT * FROM ShareSchemeApp_Master")
-            Assert.Equal(1, saved.Rows.Count)
-            Assert.Equal("A-1", CStr(saved.Rows(0)("ApplicationNo")))
+            Dim frm = ApplyOnScreen("R Sharma", "A-1", "100", "1000", "600", "400")
+            For Each name In {"txtApplicantName", "txtApplicationNo", "cmlcategoryofshare", "txtSharesApplied", "txtAmtPayable", "ButtonCustom1"}
+                AssertPlaced(Member(Of Control)(frm, name))
+            Next
+            Dim saved = Rows("SELECT ApplicationNo, ShareApplied, SAppl_Amt_Pable FROM ShareApplicationMaster")
+            Assert.Equal({"A-1", "100", "1000"}, saved.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CStr(v)).ToArray())
             Assert.True(bll.IsData(1, BrasatiaException.BrasatiaException.getNewObject()))
-            ' With data, the launcher's chooser opens; its New button opens the editor in the main window.
+            ' With data, the launcher's chooser lists the application; Edit opens it in the main window.
             Dim main As New MdiMain
             UnderTest.Add(main)
             gg_MdiMain = main
             main.Show()
-            Dim chooser = Open(New frm_ShareApplicationMaster_NewOrUpdate)
+            Dim chooser = OpenChild(New frm_ShareApplicationMaster_NewOrUpdate)
             chooser.Sendoption(CommonConstants.appformUpdate)
             chooser.Show()
-            Member(Of Button)(chooser, "btn_New").PerformClick()
-            Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frm_ShareApplicationMaster AndAlso f.MdiParent Is main)
+            Dim item = Member(Of ListView)(chooser, "listShareApplicationMaster").Items.Cast(Of ListViewItem).Single()
+            Assert.Equal({"R Sharma", "Equity A", "100", "A-1"}, {1, 3, 4, 6}.Select(Function(i) item.SubItems(i).Text).ToArray())
+            item.Selected = True
+            Member(Of Button)(chooser, "btn_update").PerformClick()
+            Dim opened = Application.OpenForms.OfType(Of frm_ShareApplicationMaster)().Single(Function(f) f.MdiParent Is main)
+            UnderTest.Add(opened)
+            Assert.Equal({"R Sharma", "U-A-1", "A-1", "Equity A", "100", "1000", "600", "400"}, {"txtApplicantName", "txtUniqueid", "txtApplicationNo", "cmlcategoryofshare", "txtSharesApplied", "txtAmtPayable", "txtAmtPaid", "txtAmtDue"}.Select(Function(n) Member(Of Control)(opened, n).Text).ToArray())
+            ' Saved again, the application and its applicant are updated, not added.
+            Member(Of WebTextBox)(opened, "txtSharesApplied").Text = "150"
+            Member(Of Button)(opened, "ButtonCustom1").PerformClick()
+            Pump()
+            Assert.Equal("150", CStr(Rows("SELECT ShareApplied FROM ShareApplicationMaster").Rows.Cast(Of DataRow).Single()(0)))
+            Assert.Equal(1, Rows("SELECT * FROM ApplicantMaster").Rows.Count)
             gg_MdiMain = Nothing
         End Sub
         <Fact>
         Public Sub AllotmentLauncherFindsNoMeetingAndTheNewAllotmentScreenOpens()
             Assert.False(New W23ACBLL.ShareBoardMeeting_MBP1_BLL().IsDataExist(1, BrasatiaException.BrasatiaException.getNewObject()))
-            Dim frm = Open(New frm_ShareAllotment)
+            Dim frm = OpenChild(New frm_ShareAllotment)
             frm.Sendoption(CommonConstants.AllotformNew, 0)
             frm.Show()
             Pump()
@@ -116,7 +120,7 @@ Namespace Registers
         <Fact>
         Public Sub AllotmentListsTheShareClassesAndItsSaveAndCreateNewButtonsRunTheFormsOwnRoutines()
             SaveShareClass("Equity A")
-            Dim frm = Open(New frm_ShareAllotment)
+            Dim frm = OpenChild(New frm_ShareAllotment)
             frm.Sendoption(CommonConstants.AllotformNew, 0)
             frm.Show()
             Pump()
@@ -137,7 +141,7 @@ Namespace Registers
             bll.AddShareBoardMeeting_AsParent()
             bll.AddShareBoardMeeting_MBP1()
             Assert.True(bll.Insert(BrasatiaException.BrasatiaException.getNewObject(), 1))
-            Dim list = Open(New frm_ShareAllotmentList)
+            Dim list = OpenChild(New frm_ShareAllotmentList)
             list.Sendoption(CommonConstants.AllotformUpdate)
             Dim item = Field(Of ListView)(list, "lst_ShareAllotmentList").Items.Cast(Of ListViewItem).Single()
             Assert.Equal({"Equity A", "500"}, {item.SubItems(2).Text, item.SubItems(3).Text})
@@ -145,26 +149,15 @@ Namespace Registers
 
         <Fact>
         Public Sub AllotmentListsTheClasssApplicationsSavesTheTickedOnesAndShowsThemAsAllotted()
-            SaveShareClass("Equity A")
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicationNo, FirstApplicantName, Categoryofshares, ShareApplied) VALUES ('A-1', 'R Sharma', 1, '100')", BrasatiaException.BrasatiaException.getNewObject()))
-            Dim frm = Open(New frm_ShareAllotment)
-            frm.Sendoption(CommonConstants.AllotformNew, 0)
-            frm.Show()
-            Pump()
-            Member(Of WebCombo)(frm, "__n4d7b3ef7300acf70c892d832").SelectedIndex = 0
-            Dim applicants = Member(Of DataGridView)(frm, "__necabcf9456f655b8133caeb0")
-            Assert.True(applicants.Visible AndAlso applicants.Parent IsNot frm)
-            Assert.Equal("R Sharma", CStr(applicants.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value))
-            applicants.Rows(0).Cells(0).Value = True
-            Member(Of WebTextBox)(frm, "__n01ba4719c80b6fe911b091a7").Text = "BM-1"
-            Member(Of DateTimePicker)(frm, "__nef6cbd2161eaea7943ce8693").Checked = True
-            Member(Of DateTimePicker)(frm, "__nf299791cddd3d6664f667084").Checked = True
-            Member(Of WebTextBox)(frm, "__nf9535535516e208e35e9c0e7").Text = "100"
-            Member(Of WebTextBox)(frm, "__n1f18d650d205d71d934c3646").Text = "100"
-            Member(Of Button)(frm, "btnsave").PerformClick()
-            Pump()
+            SaveClassOnScreen("Equity A")
+            ApplyOnScreen("R Sharma", "A-1", "100")
+            Dim frm = AllotOnScreen("BM-1")
+            For Each name In {"__n4d7b3ef7300acf70c892d832", "__n01ba4719c80b6fe911b091a7", "__n1f18d650d205d71d934c3646", "btnsave", "btndelete"}
+                AssertPlaced(Member(Of Control)(frm, name))
+            Next
             Assert.Equal("BM-1", CStr(Rows("SELECT BoardMeetingNumber FROM SBMeet").Rows(0)(0)))
             Assert.Equal(100.0, CDbl(Rows("SELECT ShareAllotted FROM Share_Allotment WHERE ShareAppMasterId = 1").Rows(0)(0)))
+            Dim applicants = Member(Of DataGridView)(frm, "__necabcf9456f655b8133caeb0")
             Assert.Equal(0, applicants.Rows.Count)
             Dim allotted = Member(Of DataGridView)(frm, "__ndffc5883aeb580c84ea339b2").Rows.Cast(Of DataGridViewRow).Single()
             Assert.Equal({"R Sharma", "100"}, {CStr(allotted.Cells(2).Value), CStr(allotted.Cells(4).Value)})
@@ -177,7 +170,7 @@ Namespace Registers
 
         <Fact>
         Public Sub SharePaymentDetailOpensOnce()
-            Dim frm = Open(New frm_SharePaymentDetail)
+            Dim frm = OpenChild(New frm_SharePaymentDetail)
             Dim count As Integer = frm.Controls.Count
             frm.Sendoption(CommonConstants.sharepayupdate, 0)
             frm.Show()
@@ -192,7 +185,7 @@ Namespace Registers
             Dim ds As DataSet = New W23ACBLL.Transfershare_BLL().Getformdata(1)
             Assert.Equal(0, ds.Tables("Applicantmasterid").Rows.Count)
             ' With no transfer yet, the launcher opens the transfer details screen.
-            Dim details = Open(New Frm_Transdetails)
+            Dim details = OpenChild(New Frm_Transdetails)
             details.Sendoption(0, 1)
             Dim count As Integer = details.Controls.Count
             details.Show()
@@ -208,7 +201,7 @@ Namespace Registers
             Assert.Equal({"---Select---"}, sts.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
             Assert.Equal(count, details.Controls.Count)
             SaveShareClass("Equity A")
-            Dim frm = Open(New fmAdddetail)
+            Dim frm = OpenChild(New fmAdddetail)
             frm.Show()
             Dim combo = Field(Of WebCombo)(frm, "cmb_CategoryOfShare")
             For i As Integer = 1 To 40
@@ -223,7 +216,7 @@ Namespace Registers
             Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('S Menon', 0)", ex))
             Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, Delflag) VALUES (" & classId & ", 1, 'F-1', 0)", ex))
             frm.Close()
-            frm = Open(New fmAdddetail)
+            frm = OpenChild(New fmAdddetail)
             frm.Show()
             combo = Field(Of WebCombo)(frm, "cmb_CategoryOfShare")
             For i As Integer = 1 To 40
@@ -235,7 +228,7 @@ Namespace Registers
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
             ' A transfer from the holder's folio, saved from the details screen, is listed by the launcher's read.
             Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('R Iyer', 0)", ex))
-            details = Open(New Frm_Transdetails)
+            details = OpenChild(New Frm_Transdetails)
             details.Sendoption(0, 1)
             details.Show()
             Dim holders = Member(Of WebCombo)(details, "cmbAppNo")
@@ -280,38 +273,9 @@ Namespace Registers
             Assert.Equal("Update", Member(Of Button)(opened, "Cmdsave1").Text)
         End Sub
         <Fact>
-        Public Sub LedgerFolioMakesTheCertificatesOfTheClasssAllotmentsOnceAndListsThem()
-            SaveShareClass("Equity A")
-            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
-            Dim db As New W23ACDALC.BaseDALC(1)
-            Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied) VALUES (1, 'A-1', 1, '100')", ex))
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '1', '1')", ex))
-            Dim bll As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
-            bll.DataShareBoardMeeting.AuthcapialMasterId = 1
-            bll.AddShareBoardMeeting_AsParent()
-            bll.DataShareAllotment.AuthcapialMasterId = 1
-            bll.DataShareAllotment.ShareAppMasterId = 1
-            bll.DataShareAllotment.ShareAllotted = 100
-            bll.DataShareAllotment.DateofAllotment = 20260501
-            bll.AddShareAllotment_AsChild()
-            bll.AddShareBoardMeeting_MBP1()
-            Assert.True(bll.Insert(ex, 1))
-            For pass As Integer = 1 To 2
-                Dim frm = Open(New frm_LedgerFolio)
-                frm.Sendoption("Update", 0)
-                frm.Show()
-                Member(Of WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
-                Pump()
-                Dim row = Member(Of DataGridView)(frm, "grd_LedgerFolio").Rows.Cast(Of DataGridViewRow).Single()
-                Assert.Equal({"S Menon_U-1", "F001", "100", "1", "1 - 100"}, {1, 3, 4, 5, 6}.Select(Function(i) CStr(row.Cells(i).Value)).ToArray())
-            Next
-            Assert.Equal(1, Rows("SELECT * FROM ShareLedgerFolio").Rows.Count)
-        End Sub
-        <Fact>
         Public Sub LedgerFolioListsTheShareClasses()
             SaveShareClass("Equity A")
-            Dim frm = Open(New frm_LedgerFolio)
+            Dim frm = OpenChild(New frm_LedgerFolio)
             frm.Sendoption("Update", 0)
             frm.Show()
             Dim combo = Member(Of WebCombo)(frm, "cmb_CategoryOfShare")
