@@ -674,7 +674,7 @@ Partial Public Class ShareFolioSetting_DALC : Inherits W23ACDALC.BaseDALC
             hshTableFields = New Dictionary(Of String, String)
             ' Returns every ShareFolioSetting row, or Nothing with the error recorded on webex if
             ' GetData throws.
-            hshTableFields.Add("Share_Folio_Setting", "Select * from ShareFolioSetting")
+            hshTableFields.Add("ShareFolioSetting", "Select * from ShareFolioSetting")
             ds = GetData(hshTableFields, webex)
 
         Catch ex As Exception

@@ -165,7 +165,7 @@ Public Class ListTransferdetail
                         ' editTransfer parses it as the transfer id; a sixth value, Member,
                         ' is added below with no visible header.
                         Lst = Me.listShareApplicationMaster.Items.Add(CheckNull(Dara.Item("code"), "0"))
-                        Lst.SubItems.Add(getCapitalName(CheckNull(Dara.Item("TranscateId"), "")))
+                        Lst.SubItems.Add(getCapitalName(CheckNull(Dara.Item("TranscateId"), 0)))
                         Lst.SubItems.Add(getTransferuserName(CheckNull(Dara.Item("ApplicationMasterIdTo"), "0")))
                         ' Only the From value gets thousands separators; the To value is shown as
                         ' stored.

@@ -388,15 +388,12 @@ Partial Class MdiMain
                 If vuy Is Nothing Then
                     vuy = New Frm_Transdetails()
                     vuy.MdiParent = vqv
-                    ' A first-time open passes Zero, One, but reopening after disposal passes One,
-                    ' Two, so the form gets different options depending on whether it was open
-                    ' before.
                     vuy.Sendoption(Zero, One)
                     vuy.Show()
                 ElseIf vuy.IsDisposed Then
                     vuy = New Frm_Transdetails()
                     vuy.MdiParent = vqv
-                    vuy.Sendoption(One, Two)
+                    vuy.Sendoption(Zero, One)
                     vuy.Show()
                 Else
                     vuy.Show()

@@ -184,7 +184,6 @@ Partial Class MdiMain
     ' The tables validatedata loads: the designation master and the auditor firms of the company.
     Friend Const tbldesigMaster As String = "DesignationMas"
     Friend Const tblFirmMaster As String = "AuditorName"
-    Friend Const Two As Integer = 2
     Friend NotInheritable Class W23AC_CommonConst
         Public Const TaggingLogtoXbrlPath As Integer = 2
         Public Const TaggingPath As Integer = 1

@@ -51,7 +51,7 @@ Public Class frm_ShareFolioSetting
     Dim CheckPkId As String = String.Empty
     ''' <summary>
     ''' Every share folio setting row, unfiltered; AuthCapisEvent looks them up through the
-    ''' "Share_Folio_Setting" table.
+    ''' "ShareFolioSetting" table.
     ''' </summary>
     Dim AuthCapisEventDs As System.Data.DataSet
 
@@ -221,10 +221,10 @@ Public Class frm_ShareFolioSetting
         SSettingId = 0
         If Not AuthCapisEventDs Is Nothing Then
 
-            If Not AuthCapisEventDs.Tables("Share_Folio_Setting") Is Nothing Then
+            If Not AuthCapisEventDs.Tables("ShareFolioSetting") Is Nothing Then
 
                 'Initialise the new array
-                Dim reader() As DataRow = AuthCapisEventDs.Tables("Share_Folio_Setting").Select("AuthcapialMasterId=" & nPrimId)
+                Dim reader() As DataRow = AuthCapisEventDs.Tables("ShareFolioSetting").Select("AuthcapialMasterId=" & nPrimId)
 
 
                 ' If several settings rows share this master id, the last row in the array

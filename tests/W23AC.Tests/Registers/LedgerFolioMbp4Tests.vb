@@ -58,36 +58,27 @@ Namespace Registers
             Assert.Equal({"Vega Ltd", Nothing}, grid2.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
         End Sub
         <Fact>
-        Public Sub LedgerFolioWritesTheAmountsAndPrintsTheCertificateOfATickedSavedRow()
-            Dim bll As New W23ACBLL.AuthCapital_BLL
-            bll.DataAuthcapialMaster.shrclassname = "Equity A"
-            bll.DataAuthcapialMaster.NoofShare = 1000
-            bll.AddAuthcapialMaster()
-            bll.AddAuthCapital()
-            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
-            Assert.True(bll.Insert(ex, 1))
-            Dim db As New W23ACDALC.BaseDALC(1)
-            Assert.True(db.Delete("INSERT INTO ApplicantMaster (FirstApplicantName, UniqueIdentNo, DelFlag) VALUES ('S Menon', 'U-1', 0)", ex))
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareApplicationMaster (ApplicantMasterId, ApplicationNo, Categoryofshares, ShareApplied, SAppl_Amt_Pable, SAppl_Amt_Paid, SAppl_Amt_Due) VALUES (1, 'A-1', 1, '100', 1000, 600, 400)", ex))
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareFolioSetting (AuthcapialMasterId, ShareFolioNo, ShareCertificNo, ShareDistinctNo) VALUES (1, 'F001', '7', '1')", ex))
-            Dim allot As New W23ACBLL.ShareBoardMeeting_MBP1_BLL
-            allot.DataShareBoardMeeting.AuthcapialMasterId = 1
-            allot.AddShareBoardMeeting_AsParent()
-            allot.DataShareAllotment.AuthcapialMasterId = 1
-            allot.DataShareAllotment.ShareAppMasterId = 1
-            allot.DataShareAllotment.ShareAllotted = 100
-            allot.DataShareAllotment.DateofAllotment = 20260501
-            allot.AddShareAllotment_AsChild()
-            allot.AddShareBoardMeeting_MBP1()
-            Assert.True(allot.Insert(ex, 1))
-            Dim frm = Open(New frm_LedgerFolio)
-            frm.Sendoption("Update", 0)
-            frm.Show()
-            Member(Of WebControl.WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
-            Pump()
-            ' The certificate made for the allotment carries the application's amounts payable, paid and due.
-            Dim made = Rows("SELECT * FROM ShareLedgerFolio").Rows(0)
+        Public Sub LedgerFolioMakesTheCertificatesOnceWithTheAmountsAndPrintsTheCertificateOfATickedSavedRow()
+            ' Class, its folio setting, an application with its amounts and its allotment, each on its screen.
+            Dim capital = SaveClassOnScreen("Equity A")
+            OnFolioSetting(capital, Sub(dialog) SetFolio(dialog, "F001", "7", "1"))
+            ApplyOnScreen("S Menon", "A-1", "100", "1000", "600", "400")
+            AllotOnScreen("BM-1")
+            Dim frm As frm_LedgerFolio = Nothing
+            For pass As Integer = 1 To 2
+                frm = OpenChild(New frm_LedgerFolio)
+                frm.Sendoption("Update", 0)
+                frm.Show()
+                Member(Of WebControl.WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
+                Pump()
+                Dim row = Member(Of DataGridView)(frm, "grd_LedgerFolio").Rows.Cast(Of DataGridViewRow).Single()
+                Assert.Equal({"S Menon_U-A-1", "F001", "100", "7", "1 - 100"}, {1, 3, 4, 5, 6}.Select(Function(i) CStr(row.Cells(i).Value)).ToArray())
+            Next
+            ' The certificate, made once for the allotment, carries the application's amounts payable, paid and due.
+            Dim made = Rows("SELECT * FROM ShareLedgerFolio").Rows.Cast(Of DataRow).Single()
             Assert.Equal({1000.0, 600.0, 400.0}, {CDbl(made("Amtpayble")), CDbl(made("AmtPaid")), CDbl(made("Amtdue"))})
+            AssertPlaced(Member(Of Control)(frm, "rbn_PDF"))
+            AssertPlaced(Member(Of Control)(frm, "btn_GenerateCertificate"))
             ' The holder's name cell is clicked (it names the file) and the row ticked; PDF is chosen.
             Dim grid = Member(Of DataGridView)(frm, "grd_LedgerFolio")
             grid.CurrentCell = grid.Rows(0).Cells(1)

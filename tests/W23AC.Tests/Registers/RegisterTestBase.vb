@@ -96,7 +96,7 @@ Namespace Registers
             Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0, c.Name & " is not shown")
             Do Until TypeOf c Is Form
                 Dim scrolls As Boolean = TypeOf c.Parent Is ScrollableControl AndAlso DirectCast(c.Parent, ScrollableControl).AutoScroll
-                Assert.True(scrolls OrElse c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " lies outside " & c.Parent.Name)
+                Assert.True(scrolls OrElse c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString() & " lies outside " & c.Parent.Name & " " & c.Parent.ClientRectangle.ToString())
                 c = c.Parent
             Loop
         End Sub

@@ -29,36 +29,54 @@ Namespace Registers
             Next
             Dim picks = Field(Of ListView)(list, "lst_director")
             picks.Visible = True
-            picks.Items(0).Selected = True
+            picks.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "S Menon").Selected = True
             list.GetType().GetMethod("lst_director_DoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {picks, EventArgs.Empty})
             Return list
         End Function
 
+        ''' <summary>The main window's Transfer of Shares launcher, and the details screen it opens.</summary>
+        Private Function Launch(ByVal main As MdiMain) As Frm_Transdetails
+            main.GetType().GetMethod("pmtransshar_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {Nothing, EventArgs.Empty})
+            Dim frm = Application.OpenForms.OfType(Of Frm_Transdetails)().Single(Function(f) f.MdiParent Is main AndAlso Not f.IsDisposed)
+            UnderTest.Add(frm)
+            Loaded(frm)
+            Return frm
+        End Function
+
         <Fact>
         Public Sub AListedTransferReopensWithItsValuesAndAnEditIsSavedAsAnUpdate()
-            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
-            For Each q As String In {"INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('S Menon', 0)",
-                             "INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('R Iyer', 0)",
-                             "INSERT INTO AuthCapitalMaster (shrclassname) VALUES ('Equity')",
-                             "INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, DistinctiveNoFrom, Delflag) VALUES (1, 1, 'F-1', '101', 0)"}
-                Assert.True(New W23ACDALC.BaseDALC(1).Delete(q, ex))
+            ' Two holders' folios, made through the class, folio setting, applications, allotment and ledger folio screens.
+            Dim capital = SaveClassOnScreen("Equity")
+            OnFolioSetting(capital, Sub(dialog) SetFolio(dialog, "F001", "1", "101"))
+            ApplyOnScreen("S Menon", "A-1", "100")
+            ApplyOnScreen("R Iyer", "A-2", "50")
+            AllotOnScreen("BM-1")
+            Dim ledger = OpenChild(New frm_LedgerFolio)
+            ledger.Sendoption("Update", 0)
+            ledger.Show()
+            Member(Of WebCombo)(ledger, "cmb_CategoryOfShare").SelectedIndex = 1
+            Pump()
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            main.Bounds = New Drawing.Rectangle(0, 0, 1280, 1024) ' maximised on a 1280x1024 screen
+            ' With no transfer yet the launcher opens a new transfer, again once the first screen is closed.
+            Launch(main).Close()
+            Dim frm = Launch(main)
+            Assert.Equal("Save", Member(Of Button)(frm, "Cmdsave1").Text)
+            For Each name In {"cmbAppNo", "txtNOsharetransfrm", "cmbtransfreename", "txtDiffentnofrm", "cmbDistnoTrans", "txttransMode", "cmbDistmentoTransform", "btnSave"}
+                AssertPlaced(Member(Of Control)(frm, name))
             Next
-            Dim parent As New Form With {.IsMdiContainer = True}
-            Dim frm As New Frm_Transdetails
-            UnderTest.AddRange({parent, frm})
-            parent.Show()
-            frm.MdiParent = parent
-            frm.Sendoption(0, 0)
-            frm.Show()
-            Loaded(frm)
-            Member(Of WebCombo)(frm, "cmbAppNo").SelectedIndex = 0
+            Dim pick = Sub(combo As String, text As String) Member(Of WebCombo)(frm, combo).SelectedIndex = Member(Of WebCombo)(frm, combo).Items.Cast(Of Object).ToList().FindIndex(Function(x) CStr(x) = text)
+            pick("cmbAppNo", "S Menon")
             Member(Of DateTimePicker)(frm, "dtptransDate").Value = #5/4/2026#
             Member(Of WebTextBox)(frm, "txtNOsharetransfrm").Text = "10"
-            Member(Of WebCombo)(frm, "cmbtransfreename").SelectedIndex = 1
+            pick("cmbtransfreename", "R Iyer")
             Member(Of WebTextBox)(frm, "txtDiffentnofrm").Text = "110"
-            Member(Of WebCombo)(frm, "cmbDistnoTrans").SelectedIndex = 1
+            pick("cmbDistnoTrans", "Equity")
             Member(Of WebTextBox)(frm, "txttransMode").Text = "Transmission"
-            Member(Of WebCombo)(frm, "cmbDistmentoTransform").SelectedIndex = 0
+            pick("cmbDistmentoTransform", "101")
             Member(Of Button)(frm, "btnSave").PerformClick()
 
             ' Update on the listed transfer opens the details screen with the transfer's saved values.
@@ -72,7 +90,6 @@ Namespace Registers
             Loaded(opened)
             Assert.Equal({"S Menon", "R Iyer", "10", "110", "Equity", "Transmission", "101"}, {"cmbAppNo", "cmbtransfreename", "txtNOsharetransfrm", "txtDiffentnofrm", "cmbDistnoTrans", "txttransMode", "cmbDistmentoTransform"}.Select(Function(n) Member(Of Control)(opened, n).Text).ToArray())
             Assert.Equal(#5/4/2026#, Member(Of DateTimePicker)(opened, "dtptransDate").Value.Date)
-            Assert.True(Member(Of Control)(opened, "txtDiffentnofrm").Left > 0)
 
             ' An edit saved again updates that transfer, and the list shows the change.
             Member(Of WebTextBox)(opened, "txtDiffentnofrm").Text = "120"
@@ -81,6 +98,7 @@ Namespace Registers
             Assert.Equal({120.0, 10.0, 2.0, 1.0, 2.0, 101.0}, saved.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CDbl(v)).ToArray())
             Dim row = Field(Of ListView)(ListOfTransferor(), "listShareApplicationMaster").Items.Cast(Of ListViewItem).Single()
             Assert.Equal({"Equity", "R Iyer", "101", "120"}, {row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(4).Text})
+            gg_MdiMain = Nothing
         End Sub
     End Class
 End Namespace
