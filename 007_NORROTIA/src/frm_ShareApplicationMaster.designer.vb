@@ -1009,7 +1009,7 @@ Partial Class frm_ShareApplicationMaster
             Next
         Next
         ButtonCustom1.Text = "Save"
-        ButtonCustom1.Location = New System.Drawing.Point(650, 12 + 13 * 30)
+        ButtonCustom1.Location = New System.Drawing.Point(180, 12 + 13 * 30)
         ButtonCustom1.Size = New System.Drawing.Size(100, 26)
         page.Controls.Add(ButtonCustom1)
     End Sub
