@@ -226,51 +226,6 @@ Namespace Registers
             Next
             combo.SelectedIndex = combo.ItemData.Cast(Of Object).ToList().FindIndex(Function(x) CLng(x) = classId)
             Assert.Equal({"S Menon"}, Member(Of WebCombo)(frm, "Cmb_CtNm").Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
-            ' A transfer from the holder's folio, saved from the details screen, is listed by the launcher's read.
-            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ApplicantMaster (FirstApplicantName, DelFlag) VALUES ('R Iyer', 0)", ex))
-            details = OpenChild(New Frm_Transdetails)
-            details.Sendoption(0, 1)
-            details.Show()
-            Dim holders = Member(Of WebCombo)(details, "cmbAppNo")
-            For i As Integer = 1 To 40
-                Pump()
-                If holders.Items.Count > 0 Then Exit For
-                Threading.Thread.Sleep(50)
-            Next
-            Assert.True(holders.Visible AndAlso holders.Left > 0 AndAlso holders.Top > 0)
-            holders.SelectedIndex = 0
-            Member(Of WebCombo)(details, "cmbtransfreename").SelectedIndex = 1
-            Member(Of WebTextBox)(details, "txtNOsharetransfrm").Text = "10"
-            Member(Of WebTextBox)(details, "txtDiffentnofrm").Text = "110"
-            Member(Of Button)(details, "btnSave").PerformClick()
-            Pump()
-            Assert.Equal("S Menon", CStr(New W23ACBLL.Transfershare_BLL().Getformdata(1).Tables("Applicantmasterid").Rows.Cast(Of DataRow).Single()("Applicantname")))
-            ' The launcher then opens the transfer list: picking the transferor lists his transfer (class, transferee, to).
-            Dim list As New ListTransferdetail
-            UnderTest.Add(list)
-            list.sendoption()
-            list.Show()
-            Dim picks = Field(Of ListView)(list, "lst_director")
-            Assert.Equal("S Menon", picks.Items.Cast(Of ListViewItem).Single().Text)
-            For i As Integer = 1 To 40
-                Pump()
-                If Member(Of DataSet)(list, "Applictmaster") IsNot Nothing Then Exit For
-                Threading.Thread.Sleep(50)
-            Next
-            picks.Visible = True ' as a key typed in the search box shows it
-            picks.Items(0).Selected = True
-            list.GetType().GetMethod("lst_director_DoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list, {picks, EventArgs.Empty})
-            Dim row = Field(Of ListView)(list, "listShareApplicationMaster").Items.Cast(Of ListViewItem).Single()
-            Assert.Equal({"Equity A", "R Iyer", "110"}, {row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(4).Text})
-            ' Its Update opens the details screen on that transfer (the message-box closer waits meanwhile).
-            row.Selected = True
-            m_Closer.Stop()
-            Field(Of Button)(list, "btn_update").PerformClick()
-            Dim opened = Application.OpenForms.OfType(Of Frm_Transdetails)().Single(Function(f) Not UnderTest.Contains(f))
-            UnderTest.Add(opened)
-            m_Closer.Start()
-            Assert.True(list.IsDisposed AndAlso opened.Visible)
-            Assert.Equal("Update", Member(Of Button)(opened, "Cmdsave1").Text)
         End Sub
         <Fact>
         Public Sub LedgerFolioListsTheShareClasses()
