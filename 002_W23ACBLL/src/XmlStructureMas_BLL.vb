@@ -844,7 +844,7 @@ Partial Public Class XmlStructureMas_BLL
     End Function
 
     ''' <summary>
-    ''' Returns the designation tables plus TempData_FormDpt3. It calls the remote member spelt
+    ''' Returns the designation tables plus XMLStructureMas_DPT3. It calls the remote member spelt
     ''' GetData_XMLStructre_FormDPT3, and that spelling must be kept for the call to resolve.
     ''' </summary>
     Public Function GetData_XmlStructure_FormDpt3(ByVal Fyear As Integer) As DataSet
@@ -859,9 +859,9 @@ Partial Public Class XmlStructureMas_BLL
                 If dset_FormDpt3 IsNot Nothing Then
                     ' When the DPT3 set has no such table, the caller receives only the
                     ' designation tables.
-                    If dset_FormDpt3.Tables("TempData_FormDpt3") IsNot Nothing Then
+                    If dset_FormDpt3.Tables("XMLStructureMas_DPT3") IsNot Nothing Then
 
-                        Dim tempNewTable As DataTable = dset_FormDpt3.Tables("TempData_FormDpt3").Copy
+                        Dim tempNewTable As DataTable = dset_FormDpt3.Tables("XMLStructureMas_DPT3").Copy
                         tempNewTable.AcceptChanges()
                         ds.Tables.Add(tempNewTable)
                         ds.AcceptChanges()

@@ -29,6 +29,7 @@ Namespace EForms2
             paidUp.Text = "1000"
             Member(Of TextBox)(f, "tbl_01_31h_1_2_3").Text = "250"
             item20.Text = "Bank of Baroda"
+            Member(Of TextBox)(f, "txtDPT_01").Text = "7"
             save.PerformClick()
             Pump()
             ' The save's own checks warn of a bank field no screen places, then the save goes on.
@@ -51,12 +52,17 @@ Namespace EForms2
             Assert.Equal("Bank of Baroda", Member(Of TextBox)(g, "txtDPT_20").Text)
             Assert.Equal("750", Member(Of TextBox)(g, "tbl_01_31m_1_2_3").Text)
 
-            ' Typing into its "XML as of" box writes the return into the day's folder.
+            ' Typing into its "XML as of" box writes the return shown into the day's folder.
             Dim xml = Path.Combine(Application.StartupPath, "INTERBANK_XML", Date.Now.ToString("ddMMyyyy"), "UTG.xml")
             If File.Exists(xml) Then File.Delete(xml)
             Member(Of TextBox)(g, "txtasof9").Text = "1"
             Pump()
-            Assert.StartsWith("<?xml", File.ReadAllText(xml))
+            ' One element for each placed item, named by its key, holding what was typed and saved.
+            Dim written As String = File.ReadAllText(xml)
+            Assert.StartsWith("<?xml", written)
+            Assert.Contains("<DPT_20>Bank of Baroda</DPT_20>", written)
+            Assert.Contains("<DPT_05>1000</DPT_05>", written)
+            Assert.Contains("<DPT_01>7</DPT_01>", written)
             File.Delete(xml)
             gg_MdiMain = Nothing
         End Sub
