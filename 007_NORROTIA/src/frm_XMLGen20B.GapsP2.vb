@@ -87,14 +87,16 @@ Partial Public Class frm_XMLGen20B
         Friend Const [SNIF_DESCRIPTION] As String = ""
         Friend Const [TBL] As String = ""
     End Class
+    ' The entries saved on the screen as the load reads them back (p_SetField*): the table the data
+    ' layer returns them in, the element name each is saved under, its value and its ID.
     Private NotInheritable Class clsEnFieldValue
-        Friend Const [FIELD_ID] As String = ""
-        Friend Const [KOD] As String = ""
+        Friend Const [FIELD_ID] As String = "Elementname"
+        Friend Const [KOD] As String = "ID"
         Friend Const [REF_KOD] As String = ""
-        Friend Const [TBL] As String = ""
+        Friend Const [TBL] As String = "A20AC_GENM"
         Friend Const [VAL_NO] As String = ""
         Friend Const [VAL_YES] As String = ""
-        Friend Const [VALUE] As String = ""
+        Friend Const [VALUE] As String = "Data"
     End Class
     Private NotInheritable Class clsEnDarga
         Friend Const [DES_PIRUT] As String = ""

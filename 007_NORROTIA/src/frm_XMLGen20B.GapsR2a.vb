@@ -35,6 +35,7 @@ Partial Public Class frm_XMLGen20B
                     If CStr(label.Tag) = "" Then label.Tag = names(0).Substring(1)
                     label.Text = CStr(label.Tag) : label.SetBounds(10, y + 3, 380, 20) : pages(i).Controls.Add(label)
                     box.SetBounds(400, y, If(TypeOf box Is CheckBox, 30, 300), 22)
+                    m_Entries.Add(label, box)
                 End If
                 pages(i).Controls.Add(box) : y += 26
             Next
@@ -56,6 +57,8 @@ Partial Public Class frm_XMLGen20B
         ' In front once shown: controls whose windows exist before they are added stack above the others.
         AddHandler Shown, Sub() Array.ForEach(New Control() {TabControlInfo, DB_Save, btn_genlexcel}, Sub(c) c.BringToFront())
     End Sub
+    ' The entries the save writes, by the label naming each (for the load).
+    Private ReadOnly m_Entries As New Dictionary(Of Label, Control)
     Private Function ControlNamed(ByVal name As String) As Control
         Dim p = Me.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
         Return If(p Is Nothing, Nothing, TryCast(p.GetValue(Me), Control))
@@ -84,9 +87,9 @@ Partial Public Class frm_XMLGen20B
     End Sub
 
     ''' <summary>
-    ''' Lists the company's directors in both directors' grids, to be chosen for the report (the
-    ''' stored year's entries are not read back: the data layer's query filters on columns the save
-    ''' does not write).
+    ''' Lists the company's directors in both directors' grids, then shows what is saved for the year
+    ''' (Dir_Detail20B_DALC.GetData): each entry by its label's element name, each chosen director's row
+    ''' by its type; each keeps its saved ID, so the next save updates it.
     ''' </summary>
     Private Sub LoadData()
         Dim ds As DataSet = New W23ACBLL.DirectorMaster().GetDirectorList(CLSCompny.c_CompId)
@@ -98,6 +101,31 @@ Partial Public Class frm_XMLGen20B
                 grid.Rows(r).Cells(0).Value = False
                 grid.Rows(r).Cells(2).Value = dr("ID")
                 grid.Rows(r).Cells(grid.Columns.Count - 1).Value = Trim(dr("FName") & " " & dr("LName"))
+            Next
+        Next
+        p_ds31 = New W23ACBLL.Dir_Detail20B_BLL().GetData(FY, CLSCompny.c_CompId)
+        If p_ds31.Tables(clsEnFieldValue.TBL) Is Nothing Then Exit Sub
+        For Each entry As KeyValuePair(Of Label, Control) In m_Entries
+            If TypeOf entry.Value Is DateTimePicker Then
+                p_SetFieldDate(entry.Key, CType(entry.Value, DateTimePicker))
+            ElseIf TypeOf entry.Value Is TextBox Then
+                p_SetFieldText(entry.Key, CType(entry.Value, TextBox))
+            Else
+                For Each saved As DataRow In p_ds31.Tables(clsEnFieldValue.TBL).Select(clsEnFieldValue.FIELD_ID & "='" & CStr(entry.Key.Tag) & "'")
+                    CType(entry.Value, CheckBox).Checked = (CStr(saved(clsEnFieldValue.VALUE)) = My.Resources.Yes)
+                    entry.Value.Tag = saved(clsEnFieldValue.KOD)
+                Next
+            End If
+        Next
+        For Each saved As DataRow In p_ds31.Tables("A20AC_DETD").Rows
+            Dim grid As DataGridView = If(CStr(saved("Detail_Type")) = "Dir20-34", DG_Audit_Dir34, DG_Basic_Info)
+            For Each row As DataGridViewRow In grid.Rows
+                If CInt(row.Cells(GRID_DirectorMasterId_COLUMN).Value) <> CInt(saved("DirectorMasterId")) Then Continue For
+                row.Cells(GRID_Select_COLUMN).Value = True
+                row.Cells(GRID_Direct_ID_COLUMN).Value = saved("ID")
+                If CLng(saved("DateOfApp")) > 0 Then row.Cells(3).Value = WebControlCS.UtilHelper.NumberToDate(saved("DateOfApp"))
+                If CLng(saved("DateOfsigning")) > 0 Then row.Cells(4).Value = WebControlCS.UtilHelper.NumberToDate(saved("DateOfsigning"))
+                If grid Is DG_Basic_Info Then row.Cells(GRID_DirDetailsNumOfShare_COLUMN).Value = saved("Num_EShare") : row.Cells(GRID_DirDetailsPercent_COLUMN).Value = saved("Per_Cent")
             Next
         Next
     End Sub

@@ -20,7 +20,8 @@ CREATE TABLE [A20AC_DETD] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
-  [ID_GENM] TEXT COLLATE NOCASE
+  -- The row a deselected director's entry is removed by (Dir_Detail20B_DALC.Insert): its own ID.
+  [ID_GENM] INTEGER AS ([ID])
 );
 
 CREATE TABLE [A20AC_GENM] (
@@ -32,8 +33,10 @@ CREATE TABLE [A20AC_GENM] (
   [FlagC2] TEXT COLLATE NOCASE,
   [FlagN1] TEXT COLLATE NOCASE,
   [FlagN2] TEXT COLLATE NOCASE,
-  [FLG_N2] TEXT COLLATE NOCASE,
-  [flag_n1] INT DEFAULT 0
+  -- Dir_Detail20B_DALC.GetData reads the year saved (Fyear) as FLG_N2, and the rows saved (each
+  -- marked 1 when it is written) by flag_n1.
+  [FLG_N2] TEXT COLLATE NOCASE AS ([Fyear]),
+  [flag_n1] INT DEFAULT 1
 );
 
 CREATE TABLE [Address] (
@@ -2296,10 +2299,8 @@ CREATE TABLE [IndustrialActivity_Master] (
   [IndustrialActivity_Code] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [INV_BMOV] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [FLG_N2] TEXT COLLATE NOCASE
-);
+-- The Form 20B directors' entries as Dir_Detail20B_DALC.GetData reads them (FLG_N2 the year).
+CREATE VIEW [INV_BMOV] AS SELECT *, [Fyear] AS [FLG_N2] FROM [A20AC_DETD];
 
 CREATE TABLE [IssuedCapitalMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -5358,7 +5359,8 @@ CREATE VIEW [MGT7Data] AS
 -- The Form 20B XML layout that cls_Generatexml_Form20B walks in table order (read as XMLStructureMas_20B):
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value DataType 2 takes from
 -- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text): the company, the year and
--- the share capital totals saved for the year on the MGT-7 share capital screen.
+-- the share capital totals saved for the year on the MGT-7 share capital screen, then the entries saved on
+-- the Form 20B screen for the year (by the element name each is saved under; 5 a date).
 INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
   ('Form20B', '1', NULL, NULL, NULL, NULL, 1),
   ('CIN', '3', '2', 'Form20BData', 'CIN', '3', 2),
@@ -5370,11 +5372,31 @@ INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNa
   ('AuthorisedCapital', '3', '2', 'Form20BData', 'EquityShare2_AuthorisedCapital', '3', 8),
   ('IssuedCapital', '3', '2', 'Form20BData', 'EquityShare3_IssuedCapital', '3', 9),
   ('SubscribedCapital', '3', '2', 'Form20BData', 'EquityShare4_SubscribedPaidupCapital', '3', 10),
-  ('Form20B', '2', NULL, NULL, NULL, NULL, 11);
+  ('Basic_directorsconfirmation', '3', '2', 'Form20BData', 'Basic_directorsconfirmation', '3', 11),
+  ('Basic_report_approved', '3', '2', 'Form20BData', 'Basic_report_approved', '3', 12),
+  ('Basic_report_approved_on', '3', '2', 'Form20BData', 'Basic_report_approved_on', '5', 13),
+  ('Basic_Beginning_year', '3', '2', 'Form20BData', 'Basic_Beginning_year', '5', 14),
+  ('Basic_in_part_III', '3', '2', 'Form20BData', 'Basic_in_part_III', '3', 15),
+  ('Basic_in_part_III_explanation', '3', '2', 'Form20BData', 'Basic_in_part_III_explanation', '3', 16),
+  ('Basic_in_part_V_explanation', '3', '2', 'Form20BData', 'Basic_in_part_V_explanation', '3', 17),
+  ('Basic_name_of_director_person_authorized', '3', '2', 'Form20BData', 'Basic_name_of_director_person_authorized', '3', 18),
+  ('Basic_data_type', '3', '2', 'Form20BData', 'Basic_data_type', '3', 19),
+  ('Basic_ifrs', '3', '2', 'Form20BData', 'Basic_ifrs', '3', 20),
+  ('Basic_date', '3', '2', 'Form20BData', 'Basic_date', '3', 21),
+  ('Dir34_date_given', '3', '2', 'Form20BData', 'Dir34_date_given', '3', 22),
+  ('Dir34_date', '3', '2', 'Form20BData', 'Dir34_date', '5', 23),
+  ('Dir34_number_of_fully_paid_bonus_share', '3', '2', 'Form20BData', 'Dir34_number_of_fully_paid_bonus_share', '3', 24),
+  ('Dir35_submitted', '3', '2', 'Form20BData', 'Dir35_submitted', '3', 25),
+  ('Dir36_directors', '3', '2', 'Form20BData', 'Dir36_directors', '3', 26),
+  ('Dir37_general_manager', '3', '2', 'Form20BData', 'Dir37_general_manager', '3', 27),
+  ('Dir38_1_name_of_director_person_authorized', '3', '2', 'Form20BData', 'Dir38_1_name_of_director_person_authorized', '3', 28),
+  ('Dir38_2_designation_of_director_person_authorized', '3', '2', 'Form20BData', 'Dir38_2_designation_of_director_person_authorized', '3', 29),
+  ('Form20B', '2', NULL, NULL, NULL, NULL, 30);
 -- The values the Form 20B XML writes (read as Form20BData for the company and year): those the MGT-7 XML
--- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name).
+-- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name; a
+-- date left unticked is saved empty and has none).
 CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]
-  UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], [Data] FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';
+  UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], NULLIF([Data], '') FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';
 -- h33
 -- The Form 17 (CHG-4) XML layout that cls_GenerateXML_FormCHG4 walks in table order: ATTRIBUTE_ID 1 opens
 -- the element ATTRIBUTE_VAL, 2 closes it, 3 writes it with the value saved on the screen under the label

@@ -86,7 +86,9 @@ Namespace WebControlCS
             Return Math.Round(Val(value), digits, MidpointRounding.AwayFromZero)
         End Function
 
+        ''' <summary>A stored value as its control takes it: a yyyyMMdd number as that date (a date picker), any other as a whole number.</summary>
         Public Shared Function p_aa_Dr(ByVal value As Object) As Object
+            If Safe(value).Length = 8 AndAlso NumberToDate(value) <> Date.MinValue Then Return NumberToDate(value)
             Return CInt(Val(value))
         End Function
 

@@ -153,7 +153,7 @@ Namespace XmlImport
             Field(Of TextBox)(capital, "txtShare_Capital_Total_D3").Text = "500000"
             Field(Of Button)(capital, "BtnSave").PerformClick()
             Pump(800)
-            Exec("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')")
+            Exec("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao'), ('07654321', 'Ravi', 'Nair')")
             ' As M6:298 opens the screen: the entries its save checks, then its save, then Generate.
             Dim frm As New frm_XMLGen20B
             m_UnderTest.Add(frm)
@@ -189,6 +189,36 @@ Namespace XmlImport
             Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
             Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)
             Assert.Equal("500000", xml.Element("AuthorisedCapital").Value)
+            ' The entries typed on the screen are in it too.
+            Assert.Equal("Asha Rao", xml.Element("Basic_name_of_director_person_authorized").Value)
+            Assert.Equal(approved.ToString("yyyy-MM-dd"), xml.Element("Basic_report_approved_on").Value)
+            Assert.Equal("None", xml.Element("Dir37_general_manager").Value)
+            frm.Close()
+
+            ' Reopened as M6:298 opens it: the saved entries and the chosen director come back.
+            frm = New frm_XMLGen20B
+            m_UnderTest.Add(frm)
+            frm.SendOption("AOC1")
+            frm.Show()
+            Pump()
+            Assert.Equal("Asha Rao", Field(Of TextBox)(frm, "TXBasic_name_of_director_person_authorized").Text)
+            Assert.Equal("None", Field(Of TextBox)(frm, "CBDir37").Text)
+            Assert.True(Field(Of CheckBox)(frm, "CBDir35").Checked)
+            Assert.False(Field(Of CheckBox)(frm, "CBasic_report_approved").Checked)
+            director = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(0)
+            Assert.Equal(True, director.Cells(0).Value)
+            Assert.Equal(approved, director.Cells(3).Value)
+            Assert.Equal("100", director.Cells(5).Value.ToString)
+            ' Saved again with the other director chosen instead: the entries are updated, not added, and the first one's row goes.
+            Dim saved = XmlJobsTests.Rows("SELECT * FROM A20AC_GENM").Rows.Count
+            director.Cells(0).Value = False
+            Dim other = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(1)
+            other.Cells(0).Value = True
+            other.Cells(3).Value = approved
+            Field(Of Button)(frm, "DB_Save").PerformClick()
+            Pump(800)
+            Assert.Equal(saved, XmlJobsTests.Rows("SELECT * FROM A20AC_GENM").Rows.Count)
+            Assert.Equal("2", XmlJobsTests.Rows("SELECT DirectorMasterId FROM A20AC_DETD").Rows.Cast(Of DataRow).Single()(0).ToString)
         End Sub
 
         <Fact>
