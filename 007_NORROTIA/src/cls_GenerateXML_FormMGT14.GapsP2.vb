@@ -1,20 +1,25 @@
 ' Members that cls_GenerateXML_FormMGT14 uses and no piece declares, written from their callers.
-' The table, field, tab, position and tag names in the classes below are values the code hides
+' Given: the company the data layer reads (mdl_ResultType); the layout's table and columns (tbl_config:
+' MasterDetail_MGT14, as the BLL hands it on under TempData_Form23; Children 0 opens ElementName, 1 closes
+' it, 2 writes it with DataType 0 the text SchemeName, 1 the value saved in the column SchemeName of the
+' table MasterNamespace, shown by WidthPattern as 1 text or 3 a date); the saved filing's table (tblForm23,
+' the row whose ID_tbl2 is the filing) with the columns its typed texts and dates are saved in, each cell
+' named as its column. The other table, field, tab, position and tag names are values the code hides
 ' behind names: plain stand-ins holding an empty value.
 Partial Public Class cls_GenerateXML_FormMGT14
     ' Type codes for ConvertToDBValue.
     Private Const DT_CHAR As String = "C"
     Private Const DT_NUM As String = "N"
     Private Const DT_DECIMAL As String = "D"
-    Private Const mdl_ResultType As String = ""
+    Private ReadOnly mdl_ResultType As Integer = CompanyID
     Private ReadOnly mdl_GenDateTime As String = Now.ToString("dd/MM/yyyy HH:mm:ss")
 
     Private NotInheritable Class tbl_Mgt
-        Friend Const [E_ADDRSS] As String = ""
+        Friend Const [E_ADDRSS] As String = "tblForm23"
         Friend Const [E_ADDRSS_AddType] As String = ""
-        Friend Const [E_ADDRSS_Amount] As String = ""
+        Friend Const [E_ADDRSS_Amount] As String = "AMOUNT"
         Friend Const [E_ADDRSS_CompID] As String = ""
-        Friend Const [E_ADDRSS_RefID] As String = ""
+        Friend Const [E_ADDRSS_RefID] As String = "ID_tbl2"
         Friend Const [E_AUDREP] As String = ""
         Friend Const [E_COMP] As String = ""
         Friend Const [E_COMP_Address] As String = ""
@@ -43,40 +48,40 @@ Partial Public Class cls_GenerateXML_FormMGT14
         Friend Const [E_MANAGPOSMemd] As String = ""
         Friend Const [E_MANAGVOU_ID] As String = ""
         Friend Const [E_MEMB_AddrFilter] As String = ""
-        Friend Const [E_MEMB_AppointDate] As String = ""
+        Friend Const [E_MEMB_AppointDate] As String = "DataInput12"
         Friend Const [E_MEMB_AudID] As String = ""
-        Friend Const [E_MEMB_BirthDate] As String = ""
-        Friend Const [E_MEMB_Category] As String = ""
+        Friend Const [E_MEMB_BirthDate] As String = "DataInput14"
+        Friend Const [E_MEMB_Category] As String = "DataInput4"
         Friend Const [E_MEMB_Date] As String = ""
         Friend Const [E_MEMB_DirFilter] As String = ""
-        Friend Const [E_MEMB_ExpiryDate] As String = ""
+        Friend Const [E_MEMB_ExpiryDate] As String = "DataInput15"
         Friend Const [E_MEMB_IDNo] As String = ""
-        Friend Const [E_MEMB_Name] As String = ""
-        Friend Const [E_MEMB_Nationality] As String = ""
+        Friend Const [E_MEMB_Name] As String = "DataInput3"
+        Friend Const [E_MEMB_Nationality] As String = "DataInput10"
         Friend Const [E_MEMB_Opinion] As String = ""
-        Friend Const [E_MEMB_PassportNo] As String = ""
+        Friend Const [E_MEMB_PassportNo] As String = "DataInput6"
         Friend Const [E_MEMB_Qualified] As String = ""
         Friend Const [E_MEMB_RefID] As String = ""
         Friend Const [E_MEMB_Remark] As String = ""
-        Friend Const [E_MEMB_Resident] As String = ""
-        Friend Const [E_MEMB_ResignDate] As String = ""
+        Friend Const [E_MEMB_Resident] As String = "DataInput18"
+        Friend Const [E_MEMB_ResignDate] As String = "DataInput13"
         Friend Const [E_MEMB_State] As String = ""
         Friend Const [E_MEMB_Status] As String = ""
-        Friend Const [E_MEMB_Type] As String = ""
+        Friend Const [E_MEMB_Type] As String = "DataInput9"
         Friend Const [E_POSITION] As String = ""
         Friend Const [MgtACC1_DisclosureDirector] As String = ""
     End Class
     Private NotInheritable Class tbl_config
         Friend Const [E_STRUC_PROPOSED_RESOLN] As String = ""
-        Friend Const [E_STRUCTURE_MAS] As String = ""
-        Friend Const [E_STRUCTURE_MAS_10ATTRIBUTE] As String = ""
-        Friend Const [E_STRUCTURE_MAS_2NAME] As String = ""
-        Friend Const [E_STRUCTURE_MAS_3ENTRYPROCESS] As String = ""
-        Friend Const [E_STRUCTURE_MAS_4VAR] As String = ""
-        Friend Const [E_STRUCTURE_MAS_5DATATYPE] As String = ""
-        Friend Const [E_STRUCTURE_MAS_7NAME] As String = ""
-        Friend Const [E_STRUCTURE_MAS_8LOOPVAL] As String = ""
-        Friend Const [E_STRUCTURE_MAS_9HASATTRIB] As String = ""
+        Friend Const [E_STRUCTURE_MAS] As String = "TempData_Form23"
+        Friend Const [E_STRUCTURE_MAS_10ATTRIBUTE] As String = "Attibutes"
+        Friend Const [E_STRUCTURE_MAS_2NAME] As String = "ElementName"
+        Friend Const [E_STRUCTURE_MAS_3ENTRYPROCESS] As String = "Children"
+        Friend Const [E_STRUCTURE_MAS_4VAR] As String = "DataType"
+        Friend Const [E_STRUCTURE_MAS_5DATATYPE] As String = "WidthPattern"
+        Friend Const [E_STRUCTURE_MAS_7NAME] As String = "MasterNamespace"
+        Friend Const [E_STRUCTURE_MAS_8LOOPVAL] As String = "SchemeName"
+        Friend Const [E_STRUCTURE_MAS_9HASATTRIB] As String = "Mandatory"
     End Class
     Private NotInheritable Class FormMgt_Tab
         Friend NotInheritable Class Mgt_1
@@ -103,21 +108,21 @@ Partial Public Class cls_GenerateXML_FormMGT14
             Friend Const [Dec_Gender] As String = ""
         End Class
         Friend NotInheritable Class Mgt_5
-            Friend Const [Mem_AppointDate] As String = ""
-            Friend Const [Mem_BirthDate] As String = ""
-            Friend Const [Mem_CategoryDate] As String = ""
+            Friend Const [Mem_AppointDate] As String = "DataInput12"
+            Friend Const [Mem_BirthDate] As String = "DataInput14"
+            Friend Const [Mem_CategoryDate] As String = "DataInput4"
             Friend Const [Mem_Date] As String = ""
-            Friend Const [Mem_ExpiryDate] As String = ""
-            Friend Const [Mem_Name] As String = ""
-            Friend Const [Mem_Nationality] As String = ""
-            Friend Const [Mem_PassportNo] As String = ""
+            Friend Const [Mem_ExpiryDate] As String = "DataInput15"
+            Friend Const [Mem_Name] As String = "DataInput3"
+            Friend Const [Mem_Nationality] As String = "DataInput10"
+            Friend Const [Mem_PassportNo] As String = "DataInput6"
             Friend Const [Mem_Qualified] As String = ""
             Friend Const [Mem_Remark] As String = ""
-            Friend Const [Mem_Resident] As String = ""
+            Friend Const [Mem_Resident] As String = "DataInput18"
             Friend Const [Mem_Resident_Status] As String = ""
-            Friend Const [Mem_ResignDate] As String = ""
+            Friend Const [Mem_ResignDate] As String = "DataInput13"
             Friend Const [Mem_Status] As String = ""
-            Friend Const [Mem_Type] As String = ""
+            Friend Const [Mem_Type] As String = "DataInput9"
         End Class
         Friend NotInheritable Class Mgt_8
             Friend Const [Audit_Opinion] As String = ""

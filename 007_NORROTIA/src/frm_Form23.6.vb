@@ -345,7 +345,8 @@ Partial Public Class frm_Form23
 
         If ProfileId > 0 Then
 
-            Dim str_LogoPath As String = Application.StartupPath & "\MainLogo.jpg"
+            ' The MGT-14 template FillInForm fills (a logo picture is no PDF to fill).
+            Dim str_LogoPath As String = Application.StartupPath & "\XIV_TemplateForm_MGT-14_GL_Bus_Form_4_4.pdf"
             ' A temporary XML path under InputTempData, made unique per run by the date-format
             ' timestamp. It is deleted only after the PDF is filled and opened successfully.
             Dim xmlOutputFileName As String = Application.StartupPath & "\InputTempData\XBRLFile" & Date.Now.ToString(strFilePropertyDateFormat) & strXMLExtension
@@ -532,9 +533,8 @@ Partial Public Class frm_Form23
         ' values.
         pdfxfa.FillXfaForm(SourceXmlFile)
 
-        ' Flattening turns the filled fields into fixed page content, so the saved form is no
-        ' longer editable.
-        pdfStamper.FormFlattening = True
+        ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+        pdfStamper.FormFlattening = False
 
         ' The stamper is closed before the reader because closing the stamper writes the output
         ' from the reader's content.

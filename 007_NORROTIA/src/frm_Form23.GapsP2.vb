@@ -1,6 +1,7 @@
 ' Members that frm_Form23 uses and no piece declares, written from their callers.
 ' The named values below (table, column, key, message and caption names) are values the code
-' hides behind names: plain stand-ins holding an empty value (0, "" or False).
+' hides behind names: plain stand-ins holding an empty value (0, "" or False), except the names the
+' generate step needs (its file names, the demo flag, the company, its two messages) and j1.
 ' Controls the code uses that no piece declares are made with the form (New), not placed on it.
 Partial Public Class frm_Form23
     Private dstDesignation As Object
@@ -50,18 +51,29 @@ Partial Public Class frm_Form23
     Private Const MxTxt21 As Integer = 0
     Private Const FORM23_TYPE As String = ""
     Private Const dblvar_CompanyNo As Integer = 0
-    Private Const strFilePropertyDateFormat As String = ""
-    Private Const strXMLExtension As String = ""
-    Private Const strMessageNoCOP As String = ""
-    Private Const IsPreviewOnly As String = ""
-    Private Const MessageSaveFileTitle As String = ""
-    Private Const strPdfFileDialogFilter As String = ""
-    Private Const strPdfFileName As String = ""
-    Private Const CompanyNo As String = ""
-    Private Const strXSD_PdfExtension As String = ""
+    Private Const strFilePropertyDateFormat As String = "yyyyMMddHHmmss"
+    Private Const strXMLExtension As String = ".xml"
+    Private Const strMessageNoCOP As String = "No COP details are held for this filing: it is generated without them."
+    ' Only the XML is shown in the program's demo mode.
+    Private ReadOnly Property IsPreviewOnly As Boolean
+        Get
+            Return gg_IsDemo
+        End Get
+    End Property
+    Private Const MessageSaveFileTitle As String = "Save Form 23"
+    Private Const strPdfFileDialogFilter As String = "PDF files (*.pdf)|*.pdf"
+    Private Const strPdfFileName As String = "Form23_"
+    ' The company worked on, in the file name offered.
+    Private ReadOnly Property CompanyNo As String
+        Get
+            Return CStr(CompanyID)
+        End Get
+    End Property
+    Private Const strXSD_PdfExtension As String = ".pdf"
     Private Const strFormTypeCode As String = ""
-    Private Const strMessageNoDataInputForm As String = ""
-    Private Const pdfVersion As String = ""
+    Private Const strMessageNoDataInputForm As String = "Save the form before generating it."
+    ' The template's own PDF version is kept.
+    Private Const pdfVersion As Char = ChrW(0)
     Private Const strMessageReso_OneMemberDetailFound As String = ""
     Private Const strWhoCallThisform As String = ""
     Private Const strMessageRemoveEmployeeRecord As String = ""
@@ -130,8 +142,13 @@ Partial Public Class frm_Form23
         End Class
     End Class
 
-    ' Message texts by key: values the code hides, plain stand-in ("").
+    ' Texts by key: the save's notice (shown once the filing is saved), each check's message (the check
+    ' turns to the page of the entry and focuses it), the kinds the resolution ("1") and agreement ("2")
+    ' rows are saved under; the list values the extra checks look for (msgS18, msgS19) no file holds.
     Private Function j1(ByVal key As String) As String
-        Return ""
+        If key = "global.Notification.Save.Failed" Then Return My.Resources.ChkSaveSuccess
+        If key.EndsWith(".msgS18") OrElse key.EndsWith(".msgS19") Then Return ""
+        If key.Contains(".msgS") Then Return My.Resources.FillNullElement
+        Return key
     End Function
 End Class

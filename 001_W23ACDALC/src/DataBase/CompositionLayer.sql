@@ -4614,7 +4614,8 @@ CREATE TABLE [tblForm23] (
   [dataInput22] TEXT COLLATE NOCASE,
   [DELETED] INT DEFAULT 0,
   [FinYear] INTEGER AS ([fYEAR]),
-  [ID_tbl2] TEXT COLLATE NOCASE
+  -- The filing as Form23_DALC.GetData_FormMGT14_Gen finds it (its resolutions and liquidators by FlagN1).
+  [ID_tbl2] INTEGER AS ([ID])
 );
 
 CREATE TABLE [tblForm23ResoAgreement] (
@@ -5503,3 +5504,24 @@ CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr],
 -- h44
 -- The directors as the MGT-7 import (ClsImportNewMGT7) finds them again by PAN and by name.
 CREATE VIEW [DirectorList] AS SELECT ID AS DirectorId, PAN AS PANNO, FName, MName, LName FROM DirectorMast;
+-- h51
+-- Form 23 (MGT-14): GetData_FormMGT14_Gen first runs the saved query Form23 (the filings).
+CREATE VIEW [Form23] AS SELECT * FROM [tblForm23];
+-- Its XML layout (cls_GenerateXML_FormMGT14 walks it in table order after writing the opening iXBRL):
+-- Children 0 opens the element ElementName, 1 closes it, 2 writes it with DataType 1 the value saved in the
+-- column SchemeName of the filing's row in MasterNamespace, shown by WidthPattern as 1 text or 3 a date:
+-- the texts and dates typed on the screen, each under the name of the column it is saved in.
+INSERT INTO [MasterDetail_MGT14] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
+  ('FormMGT14', '0', NULL, NULL, NULL, NULL, 1),
+  ('DataInput3', '2', '1', 'tblForm23', 'DataInput3', '1', 2),
+  ('DataInput4', '2', '1', 'tblForm23', 'DataInput4', '3', 3),
+  ('DataInput6', '2', '1', 'tblForm23', 'DataInput6', '1', 4),
+  ('DataInput9', '2', '1', 'tblForm23', 'DataInput9', '1', 5),
+  ('DataInput10', '2', '1', 'tblForm23', 'DataInput10', '1', 6),
+  ('DataInput12', '2', '1', 'tblForm23', 'DataInput12', '3', 7),
+  ('DataInput13', '2', '1', 'tblForm23', 'DataInput13', '3', 8),
+  ('DataInput14', '2', '1', 'tblForm23', 'DataInput14', '3', 9),
+  ('DataInput15', '2', '1', 'tblForm23', 'DataInput15', '3', 10),
+  ('DataInput18', '2', '1', 'tblForm23', 'DataInput18', '1', 11),
+  ('FormMGT14', '1', NULL, NULL, NULL, NULL, 12),
+  ('iXBRL', '1', NULL, NULL, NULL, NULL, 13);

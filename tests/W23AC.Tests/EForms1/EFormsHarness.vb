@@ -51,10 +51,18 @@ Namespace EForms1
         End Sub
 
         Protected Messages As New List(Of String)
+        ''' <summary>The file the next save dialog is answered with (its name typed, then Save).</summary>
+        Protected SaveAs As String
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
-                    Messages.Add(f.Text & ":" & String.Join("|", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso SaveAs IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
+                    all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = SaveAs
+                    all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                    SaveAs = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                    Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) ' a message box's own text
+                    Messages.Add(f.Text & ":" & If(text Is Nothing, "", text.GetValue(f) & "|") & String.Join("|", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next

@@ -31,6 +31,8 @@ Namespace EForms1
             Assert.True(tabs.TabPages(9).ClientRectangle.Contains(place.Bounds) AndAlso place.Width > 0)
             place.Text = "Mumbai"
             Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked = True
+            Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Value = New Date(2020, 6, 15)
+            Field(Of TextBox)(frm, "nc555eab45d08845ae9f10d45").Text = "Board resolution"
             ' The designation list is the one the form's loader fills, with the first designation chosen.
             Assert.Equal("Director", Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text)
             ' The signatory list is the auditors' list the loader fills, with the first chosen.
@@ -39,6 +41,7 @@ Namespace EForms1
             Pump()
             Field(Of Button)(frm, "cmdSave").PerformClick()
             Pump()
+            Assert.Contains("Record saved successfully.", Messages.Last())
             Dim rows = Query("SELECT * FROM tblForm23")
             Assert.Equal(1, rows.Rows.Count)
             Assert.Equal("Mumbai", rows.Rows(0)("dataInput3"))
@@ -54,7 +57,7 @@ Namespace EForms1
             Dim list = Field(Of ListView)(chooser, "lvw_Form23_Data")
             Assert.Equal(1, list.Items.Count)
             Assert.Equal("Form23_TEMP", list.Items(0).Text)
-            Assert.Equal(Date.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), list.Items(0).SubItems(1).Text)
+            Assert.Equal("15/06/2020", list.Items(0).SubItems(1).Text)
 
             ' Opened from the chooser, the filing's values come back and a second save updates it.
             list.Items(0).Selected = True
@@ -73,6 +76,21 @@ Namespace EForms1
             rows = Query("SELECT * FROM tblForm23")
             Assert.Equal(1, rows.Rows.Count)
             Assert.Equal("Pune", rows.Rows(0)("dataInput3"))
+
+            ' Generate fills the MGT-14 template (beside the exe) with the filing's XML and saves it where the user says.
+            Dim exe As String = Application.StartupPath, pdf As String = IO.Path.Combine(m_Folder, "Form23.pdf")
+            IO.Directory.CreateDirectory(IO.Path.Combine(exe, "InputTempData"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XIV_TemplateForm_MGT-14_GL_Bus_Form_4_4.pdf"), IO.Path.Combine(exe, "XIV_TemplateForm_MGT-14_GL_Bus_Form_4_4.pdf"), True)
+            SaveAs = pdf
+            Field(Of Button)(frm, "btn_GenerateForm23").PerformClick()
+            Pump(2000)
+            IO.Directory.Delete(IO.Path.Combine(exe, "InputTempData"), True)
+            Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
+            Dim data = reader.AcroFields.Xfa.DatasetsNode.InnerXml
+            reader.Close()
+            For Each value In {"<DataInput3>Pune</DataInput3>", "<DataInput4>2020-06-15</DataInput4>", "<DataInput6>Board resolution</DataInput6>"}
+                Assert.Contains(value, data)
+            Next
             frm.Close()
 
             ' The dashboard's Form 23 launcher (U3) offers the same filing for the year.
