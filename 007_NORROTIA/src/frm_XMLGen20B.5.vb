@@ -298,10 +298,10 @@ Partial Public Class frm_XMLGen20B
         Dim stamper As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(reader, New FileStream(outputFile, FileMode.Create), CType("0", Char), False)
         Dim afields As iTextSharp.text.pdf.AcroFields = stamper.AcroFields
         Dim objxmlform As iTextSharp.text.pdf.XfaForm = afields.Xfa
-        ' Loads the XFA form data from the generated file; flattening then makes the saved fields
-        ' read-only.
+        ' Loads the XFA form data from the generated file; flattening stays off, as it would drop the
+        ' XFA form and the data with it.
         objxmlform.FillXfaForm(xmlPath)
-        stamper.FormFlattening = True
+        stamper.FormFlattening = False
         ' Closing the stamper writes the output and closes its stream, so it must come before the
         ' reader is closed.
         stamper.Close()

@@ -56,9 +56,7 @@ Namespace EForms1
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso SaveAs IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
-                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
-                    all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = SaveAs
-                    all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                    XmlImport.XmlJobsTests.AnswerFileDialog(f, SaveAs)
                     SaveAs = Nothing
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) ' a message box's own text

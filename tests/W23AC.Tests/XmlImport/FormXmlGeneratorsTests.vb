@@ -18,6 +18,7 @@ Namespace XmlImport
         Private WithEvents m_Closer As New Timer With {.Interval = 300}
         Private ReadOnly m_UnderTest As New List(Of Form)
         Private ReadOnly m_Messages As New List(Of String)
+        Private m_SaveAs As String ' the file the next save dialog is answered with
 
         Public Sub New()
             m_Folder = Path.Combine(Path.GetTempPath(), "FormXml_" & Guid.NewGuid().ToString("N"))
@@ -45,7 +46,10 @@ Namespace XmlImport
         ' Modal message boxes and dialogs are closed, and their text kept.
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_SaveAs IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                    XmlJobsTests.AnswerFileDialog(f, m_SaveAs)
+                    m_SaveAs = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                     ' A question is answered Yes, as the user going on with the job.
@@ -180,11 +184,16 @@ Namespace XmlImport
             Pump(800)
             Assert.True(m_Messages.Contains("Record saved successfully."), String.Join("|", m_Messages))
             Assert.Equal("Asha Rao", XmlJobsTests.Rows("SELECT Data FROM A20AC_GENM WHERE Elementname = 'Basic_name_of_director_person_authorized'").Rows(0)(0))
-            Dim made = Written(Application.StartupPath, "*_f20B.pdf", Sub() Field(Of Button)(frm, "btn_genlexcel").PerformClick())
-            Assert.True(made.Count = 1, String.Join("|", m_Messages))
-            Dim file As String = made(0)
-            Dim xml = Global.System.Xml.Linq.XDocument.Load(file).Root.Element("Form20B")
-            IO.File.Delete(file)
+            ' Generate fills the Form 20B template (beside the exe) with its XML, into the file the user names.
+            Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Template"))
+            IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Template", "Form 20B.pdf"), Path.Combine(Application.StartupPath, "Template", "Form 20B.pdf"), True)
+            m_SaveAs = Path.Combine(m_Folder, "Form20B.pdf")
+            For Each made In Written(Application.StartupPath, "*_f20B.pdf", Sub() Field(Of Button)(frm, "btn_genlexcel").PerformClick())
+                IO.File.Delete(made)
+            Next
+            Dim reader As New iTextSharp.text.pdf.PdfReader(Path.Combine(m_Folder, "Form20B.pdf"))
+            Dim xml = Global.System.Xml.Linq.XElement.Parse(reader.AcroFields.Xfa.DatasetsNode.FirstChild.InnerXml).Element("Form20B")
+            reader.Close()
             Assert.Equal("U12345MH2010PTC123456", xml.Element("CIN").Value)
             Assert.Equal("Acme Private Limited", xml.Element("CompanyName").Value)
             Assert.Equal("2023-04-01", xml.Element("FinancialYearFrom").Value)
@@ -193,7 +202,7 @@ Namespace XmlImport
             Assert.Equal("Asha Rao", xml.Element("Basic_name_of_director_person_authorized").Value)
             Assert.Equal(approved.ToString("yyyy-MM-dd"), xml.Element("Basic_report_approved_on").Value)
             Assert.Equal("None", xml.Element("Dir37_general_manager").Value)
-            frm.Close()
+            If Not frm.IsDisposed Then frm.Close() ' (it closes itself once the PDF viewer opens)
 
             ' Reopened as M6:298 opens it: the saved entries and the chosen director come back.
             frm = New frm_XMLGen20B

@@ -48,15 +48,7 @@ Namespace XmlImport
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_PickFile IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
-                    ' Mono's file dialog: the file name goes into its name box, then Open.
-                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
-                    Dim tree = all.OfType(Of TreeView)().FirstOrDefault()
-                    If tree IsNot Nothing Then ' its folder dialog: the folder is chosen (as its tree would), then OK
-                        DirectCast(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = m_PickFile
-                    Else
-                        all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = m_PickFile
-                    End If
-                    all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "OK").PerformClick()
+                    AnswerFileDialog(f, m_PickFile)
                     m_PickFile = Nothing
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso m_Drive IsNot Nothing AndAlso m_Drive(f) Then
                     m_UnderTest.Add(f) ' a dialog the test works in (m_Drive)
@@ -69,6 +61,18 @@ Namespace XmlImport
         End Sub
 
         Private m_PickFile As String
+
+        ''' <summary>Mono's file dialog answered: the file name goes into its name box (a folder dialog's
+        ''' folder is chosen as its tree would), then Open, OK or Save.</summary>
+        Friend Shared Sub AnswerFileDialog(ByVal f As Form, ByVal path As String)
+            Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
+            If all.OfType(Of TreeView)().Any() Then
+                DirectCast(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = path
+            Else
+                all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = path
+            End If
+            all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "OK" OrElse b.Text = "Save").PerformClick()
+        End Sub
         Private m_Drive As Func(Of Form, Boolean)
 
         Private Shared Function Field(Of T As Control)(ByVal form As Form, ByVal name As String) As T
