@@ -51,9 +51,14 @@ Namespace EForms1
         End Sub
 
         Protected Messages As New List(Of String)
+        ''' <summary>The file the next save dialog is answered with (its name typed, then Save).</summary>
+        Protected SaveAs As String
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso SaveAs IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                    XmlImport.XmlJobsTests.AnswerFileDialog(f, SaveAs)
+                    SaveAs = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     ' A message box keeps its text in a field of Mono's own.
                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                     Messages.Add(f.Text & ":" & String.Join("|", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & If(text Is Nothing, "", ":" & CStr(text.GetValue(f))))
