@@ -40,7 +40,7 @@ Public Class SubsidiaryComp_DALC : Implements IDisposable
     ''' <summary>
     ''' Saves every SubsdiaryCompany in alist_SubsComp within one transaction. All items are
     ''' committed or all are rolled back, depending on the final value of webexception.Message,
-    ''' which is also how the outcome reaches the caller.
+    ''' which also reaches the caller; True is returned on commit.
     ''' </summary>
     Public Function Insert(ByVal alist_SubsComp As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
 
@@ -96,6 +96,7 @@ Public Class SubsidiaryComp_DALC : Implements IDisposable
             ' With an empty list Message is never set here, so whether Commit or RollBack runs
             ' depends on the value the caller passed in.
             If (li_BrasatiaException.Message = Message.DBSuccessful) Then
+                bretval = True
                 Dim iret As Boolean = cn.Commit()
             Else
                 Dim iret As Boolean = cn.RollBack()

@@ -69,8 +69,10 @@ Friend Module BllCaptions
     Public Const msg7 As String = ""
     Public Const msg9 As String = ""
     Public Const CURRENT_RECORD As Integer = 0
-    Public Const ERRMSG_SUCCESS As Boolean = True
-    Public Const ERRMSG_FAILURE As Boolean = False
+    ' Return codes, 0 for success. SubsidiaryComp_BLL.CINExistCheck (a Boolean) answers SUCCESS, False,
+    ' once it has set the message for a CIN another row holds, so Insert stops; FAILURE lets it go on.
+    Public Const ERRMSG_SUCCESS As Integer = 0
+    Public Const ERRMSG_FAILURE As Integer = 1
     Public Const msg_Err_SaveData As Integer = 1
     Public Const msg_err_GetData As Integer = 2
     Public Const msg_err_DeleteData As Integer = 3

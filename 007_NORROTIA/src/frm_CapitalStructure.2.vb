@@ -106,10 +106,9 @@ Partial Public Class frm_CapitalStructure
                         ' The value returned by ApplyResource must convert to Double, or CDbl
                         ' throws InvalidCastException.
                         amtVal = CDbl(ResX_Forms.ApplyResource(dr(0)(FieldName.Amount), TableName.CapStruct))
-                        ' The trailing 0 forces at least one digit, and there are no decimals. For
-                        ' example, 1234567.4 shows as "1,234,567" under comma grouping, and 0
-                        ' shows as "0".
-                        box.Text = amtVal.ToString("#,###0")
+                        ' A whole number without grouping, as the checks read it back with Val:
+                        ' 1234567.4 shows as "1234567", and 0 as "0".
+                        box.Text = amtVal.ToString("0")
                         ' From here on, the Tag holds the row Id in place of the element name.
                         box.Tag = ResX_Forms.ApplyResource(dr(0)(FieldName.Id), Fields.Id)
                     End If

@@ -88,7 +88,7 @@ Partial Public Class frm_CapitalStructure
                 ' Pumping messages here lets the closed wait form leave the screen before the
                 ' modal message box blocks the UI thread.
                 Application.DoEvents()
-                MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Record Saved Successfully", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Else
                 ofrm_wait.Close()
@@ -120,7 +120,7 @@ Partial Public Class frm_CapitalStructure
         If Val(UltraTextMember1.Text) <> (Val(UltraTextMember4.Text) + Val(UltraTextMember7.Text) + Val(UltraTextMember9.Text)) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("E2 must equal G3 + E5 + E6.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember1.Focus()
 
@@ -129,35 +129,35 @@ Partial Public Class frm_CapitalStructure
             ' The first tab's bound checks require member n to be at least member n+9 (1≥10, 2≥11,
             ' 3≥12, 5≥14, 6≥15). Focus goes to the right-hand member, the one that is too large.
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G6 cannot be more than E2.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember10.Focus()
 
         ElseIf Val(UltraTextMember2.Text) < Val(UltraTextMember11.Text) Then
 
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("E7 cannot be more than G2.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember11.Focus()
 
         ElseIf Val(UltraTextMember3.Text) < Val(UltraTextMember12.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G7 cannot be more than E3.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember12.Focus()
 
         ElseIf Val(UltraTextMember5.Text) < Val(UltraTextMember14.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G8 cannot be more than E4.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember14.Focus()
 
         ElseIf Val(UltraTextMember6.Text) < Val(UltraTextMember15.Text) Then
 
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("E9 cannot be more than G4.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember15.Focus()
 
@@ -167,7 +167,7 @@ Partial Public Class frm_CapitalStructure
             ' 10=100. Because member 1≥10 was checked just before, this total is also capped by
             ' member 1.
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G6 must equal E8 + G9.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl1
             UltraTextMember10.Focus()
 
@@ -177,35 +177,35 @@ Partial Public Class frm_CapitalStructure
             ' 11≥18, 12≥19, 14≥21, 15≥22). This links each first-tab figure to its counterpart
             ' there.
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("E10 cannot be more than G6.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember17.Focus()
 
         ElseIf Val(UltraTextMember11.Text) < Val(UltraTextMember18.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G10 cannot be more than E7.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember18.Focus()
 
         ElseIf Val(UltraTextMember12.Text) < Val(UltraTextMember19.Text) Then
 
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("E11 cannot be more than G7.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember19.Focus()
 
         ElseIf Val(UltraTextMember14.Text) < Val(UltraTextMember21.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("E12 cannot be more than G8.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember21.Focus()
 
         ElseIf Val(UltraTextMember15.Text) < Val(UltraTextMember22.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G12 cannot be more than E9.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember22.Focus()
 
@@ -214,7 +214,7 @@ Partial Public Class frm_CapitalStructure
             ' This is the same sub-total rule one level down, 17 = 20 + 23. It is checked only
             ' after the bound checks on 17's inputs above have passed.
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("E10 must equal G11 + E13.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember17.Focus()
 
@@ -223,42 +223,42 @@ Partial Public Class frm_CapitalStructure
             ' This is a third level with the offset 7 again (17≥24, 18≥25, 19≥26, 21≥28, 22≥29),
             ' followed by the total 24 = 27 + 30.
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("G13 cannot be more than E10.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember24.Focus()
 
         ElseIf Val(UltraTextMember18.Text) < Val(UltraTextMember25.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("E14 cannot be more than G10.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember25.Focus()
 
         ElseIf Val(UltraTextMember19.Text) < Val(UltraTextMember26.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G14 cannot be more than E11.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember26.Focus()
 
         ElseIf Val(UltraTextMember21.Text) < Val(UltraTextMember28.Text) Then
 
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("G15 cannot be more than E12.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember28.Focus()
 
         ElseIf Val(UltraTextMember22.Text) < Val(UltraTextMember29.Text) Then
 
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("E16 cannot be more than G12.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember29.Focus()
 
         ElseIf Val(UltraTextMember24.Text) <> (Val(UltraTextMember27.Text) + Val(UltraTextMember30.Text)) Then
 
             ValidationCheck = False
-            MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("G13 must equal E15 + G16.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl2
             UltraTextMember24.Focus()
 
@@ -267,7 +267,7 @@ Partial Public Class frm_CapitalStructure
             ' This is the only rule on the fourth tab: member 31 must equal the sum of 34, 37 and
             ' 40, the G-column members of rows 18, 19 and 21.
             ValidationCheck = False
-            Dim r As DialogResult = MessageBox.Show("", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim r As DialogResult = MessageBox.Show("E17 must equal G18 + E20 + G21.", appMssg, MessageBoxButtons.OK, MessageBoxIcon.Error)
             UcBorshoItemPressControl1.SelectedTab = UltraTabPageControl4
             UltraTextMember31.Focus()
         Else
@@ -308,12 +308,11 @@ Partial Public Class frm_CapitalStructure
     End Sub
 
     ''' <summary>
-    ''' The amount in member 4 is quantity times rate, members 2 and 3, with the strings converted
-    ''' to numbers by late-bound multiplication. For example, "10" * "5" writes "50". Text that
-    ''' cannot be converted to a number makes the multiplication throw.
+    ''' The amount in member 4 is quantity times rate, members 2 and 3, each read with Val. For
+    ''' example, "10" and "5" write "50"; a box still empty counts as 0.
     ''' </summary>
     Private Sub UltraTextMember2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraTextMember2.TextChanged
-        UltraTextMember4.Text = IfNull(UltraTextMember2.Text, "") * IfNull(UltraTextMember3.Text, "")
+        UltraTextMember4.Text = Val(UltraTextMember2.Text) * Val(UltraTextMember3.Text)
     End Sub
 
     ''' <summary>
@@ -321,7 +320,7 @@ Partial Public Class frm_CapitalStructure
     ''' changes.
     ''' </summary>
     Private Sub UltraTextMember3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraTextMember3.TextChanged
-        UltraTextMember4.Text = IfNull(UltraTextMember2.Text, "") * IfNull(UltraTextMember3.Text, "")
+        UltraTextMember4.Text = Val(UltraTextMember2.Text) * Val(UltraTextMember3.Text)
     End Sub
 
     ''' <summary>
@@ -329,14 +328,14 @@ Partial Public Class frm_CapitalStructure
     ''' feeds the first rule in ValidationCheck.
     ''' </summary>
     Private Sub UltraTextMember5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraTextMember5.TextChanged
-        UltraTextMember7.Text = IfNull(UltraTextMember5.Text, "") * IfNull(UltraTextMember6.Text, "")
+        UltraTextMember7.Text = Val(UltraTextMember5.Text) * Val(UltraTextMember6.Text)
     End Sub
 
     ''' <summary>
     ''' This mirrors the handler above, so editing either input recomputes member 7.
     ''' </summary>
     Private Sub UltraTextMember6_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraTextMember6.TextChanged
-        UltraTextMember7.Text = IfNull(UltraTextMember5.Text, "") * IfNull(UltraTextMember6.Text, "")
+        UltraTextMember7.Text = Val(UltraTextMember5.Text) * Val(UltraTextMember6.Text)
     End Sub
 
 End Class

@@ -82,7 +82,8 @@ Partial Class frm_CapitalStructure
 
     ' One set of controls for the user, the save and the load: each cell box carries its cell name
     ' (E2, G2 ... G21) as the element name the save writes and the load looks up, and shows it beside
-    ' the amount box the user fills, two cells a row; the save and close buttons go below them.
+    ' the amount box the user fills, two cells a row; the save and close buttons go below them, inside
+    ' the window, which scrolls when it is made smaller.
     Private Sub PlaceSaveRows()
         For n As Integer = 1 To 40
             Dim cell As TextBox = CellBox(n), box As TextBox = AmountBox(n), x As Integer = If(n Mod 2 = 1, 10, 260), y As Integer = 130 + ((n - 1) \ 2) * 26
@@ -92,6 +93,7 @@ Partial Class frm_CapitalStructure
         Next
         bndSave.SetBounds(10, 130 + 20 * 26 + 10, 90, 26) : bndClose.SetBounds(110, bndSave.Top, 90, 26)
         bndSave.Text = "Save" : bndClose.Text = "Close" : bndSave.BringToFront() : bndClose.BringToFront()
+        ClientSize = New Drawing.Size(480, bndSave.Bottom + 10) : AutoScroll = True
     End Sub
 
     ' The worker the Load starts fills the screen once it is done.

@@ -401,10 +401,6 @@ Partial Class frm_DetailedProfitLoss
         Me.Controls.Add(Me.btn_next)
         Me.btn_PreviousForm = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_PreviousForm)
-        Me.txt_forgnXchnGL_currnt_year_a = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_a)
-        Me.txt_forgnXchnGL_prevse_year_a = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_a)
         Me.txtCurrent1 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.txtCurrent1)
         Me.txtCurrent2 = New WebControl.WebTextBox()
@@ -447,26 +443,24 @@ Partial Class frm_DetailedProfitLoss
         Me.Controls.Add(Me.btnPrevious)
         Me.btnNext = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btnNext)
-        Me.txt_forgnXchnGL_currnt_year_b = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_b)
-        Me.txt_forgnXchnGL_currnt_year_c = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_c)
-        Me.txt_forgnXchnGL_currnt_year_d = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_d)
-        Me.txt_forgnXchnGL_currnt_year_e = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_e)
-        Me.txt_forgnXchnGL_currnt_year_f = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_currnt_year_f)
-        Me.txt_forgnXchnGL_prevse_year_b = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_b)
-        Me.txt_forgnXchnGL_prevse_year_c = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_c)
-        Me.txt_forgnXchnGL_prevse_year_d = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_d)
-        Me.txt_forgnXchnGL_prevse_year_e = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_e)
-        Me.txt_forgnXchnGL_prevse_year_f = New WebControl.WebTextBox()
-        Me.Controls.Add(Me.txt_forgnXchnGL_prevse_year_f)
+        ' Rows a to q of the save and the load (txt_forgnXchnGL_...) are the boxes 10002 to 10021 on the form.
+        Me.txt_forgnXchnGL_currnt_year_a = Me.txt_10002_Cur : Me.txt_forgnXchnGL_prevse_year_a = Me.txt_10002_Pre
+        Me.txt_forgnXchnGL_currnt_year_b = Me.txt_10003_Cur : Me.txt_forgnXchnGL_prevse_year_b = Me.txt_10003_Pre
+        Me.txt_forgnXchnGL_currnt_year_c = Me.txt_10004_Cur : Me.txt_forgnXchnGL_prevse_year_c = Me.txt_10004_Pre
+        Me.txt_forgnXchnGL_currnt_year_d = Me.txt_10005_Cur : Me.txt_forgnXchnGL_prevse_year_d = Me.txt_10005_Pre
+        Me.txt_forgnXchnGL_currnt_year_e = Me.txt_10006_Cur : Me.txt_forgnXchnGL_prevse_year_e = Me.txt_10006_Pre
+        Me.txt_forgnXchnGL_currnt_year_f = Me.txt_10007_Cur : Me.txt_forgnXchnGL_prevse_year_f = Me.txt_10007_Pre
+        Me.txt_forgnXchnGL_currnt_year_g = Me.txt_10008_Cur : Me.txt_forgnXchnGL_prevse_year_g = Me.txt_10008_Pre
+        Me.txt_forgnXchnGL_currnt_year_h = Me.txt_10009_Cur : Me.txt_forgnXchnGL_prevse_year_h = Me.txt_10009_Pre
+        Me.txt_forgnXchnGL_currnt_year_i = Me.txt_10010_Cur : Me.txt_forgnXchnGL_prevse_year_i = Me.txt_10010_Pre
+        Me.txt_forgnXchnGL_currnt_year_j = Me.txt_10010b_Cur : Me.txt_forgnXchnGL_prevse_year_j = Me.txt_10010b_Pre
+        Me.txt_forgnXchnGL_currnt_year_k = Me.txt_10011_Cur : Me.txt_forgnXchnGL_prevse_year_k = Me.txt_10011_Pre
+        Me.txt_forgnXchnGL_currnt_year_l = Me.txt_10012_Cur : Me.txt_forgnXchnGL_prevse_year_l = Me.txt_10012_Pre
+        Me.txt_forgnXchnGL_currnt_year_m = Me.txt_10013_Cur : Me.txt_forgnXchnGL_prevse_year_m = Me.txt_10013_Pre
+        Me.txt_forgnXchnGL_currnt_year_n = Me.txt_10014_Cur : Me.txt_forgnXchnGL_prevse_year_n = Me.txt_10014_Pre
+        Me.txt_forgnXchnGL_currnt_year_o = Me.txt_10015_Cur : Me.txt_forgnXchnGL_prevse_year_o = Me.txt_10015_Pre
+        Me.txt_forgnXchnGL_currnt_year_p = Me.txt_10016_Cur : Me.txt_forgnXchnGL_prevse_year_p = Me.txt_10016_Pre
+        Me.txt_forgnXchnGL_currnt_year_q = Me.txt_10021_Cur : Me.txt_forgnXchnGL_prevse_year_q = Me.txt_10021_Pre
         Me.lbl_forgnXchnGL_a = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.lbl_forgnXchnGL_a)
         Me.lbl_forgnXchnGL_b = New System.Windows.Forms.Label()
@@ -504,6 +498,7 @@ Partial Class frm_DetailedProfitLoss
         ' Each row label's Tag names its row's record (forgnXchnGL_a to forgnXchnGL_q).
         Dim rowLabels As System.Windows.Forms.Label() = {Me.lbl_forgnXchnGL_a, Me.lbl_forgnXchnGL_b, Me.lbl_forgnXchnGL_c, Me.lbl_forgnXchnGL_d, Me.lbl_forgnXchnGL_e, Me.lbl_forgnXchnGL_f, Me.lbl_forgnXchnGL_g, Me.lbl_forgnXchnGL_h, Me.lbl_forgnXchnGL_i, Me.lbl_forgnXchnGL_j, Me.lbl_forgnXchnGL_k, Me.lbl_forgnXchnGL_l, Me.lbl_forgnXchnGL_m, Me.lbl_forgnXchnGL_n, Me.lbl_forgnXchnGL_o, Me.lbl_forgnXchnGL_p, Me.lbl_forgnXchnGL_q}
         For i As Integer = 0 To rowLabels.Length - 1 : rowLabels(i).Tag = "forgnXchnGL_" & ChrW(AscW("a"c) + i) : Next
+        PlaceRows(rowLabels)
         Me.TextBox29 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.TextBox29)
         Me.ResumeLayout(False)

@@ -36,4 +36,21 @@ Partial Class frm_DetailedProfitLoss
             End Sub
         End Class
     End Class
+
+    ' The rows the user fills, one a line: the row's label (its tag name), the current-year box and the
+    ' previous-year box; Save and Close below them, inside the window, which scrolls when made smaller.
+    Private Sub PlaceRows(ByVal rowLabels As Label())
+        Const any = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        For i As Integer = 0 To rowLabels.Length - 1
+            Dim y As Integer = 40 + i * 26
+            rowLabels(i).SetBounds(10, y + 3, 200, 20) : rowLabels(i).Text = CStr(rowLabels(i).Tag) : rowLabels(i).BringToFront()
+            For Each side As String In {"currnt", "prevse"}
+                Dim box = CType(Me.GetType().GetProperty("txt_forgnXchnGL_" & side & "_year_" & ChrW(AscW("a"c) + i), any).GetValue(Me), TextBox)
+                box.SetBounds(If(side = "currnt", 220, 350), y, 120, 22) : box.BringToFront()
+            Next
+        Next
+        btn_save.SetBounds(10, 40 + rowLabels.Length * 26 + 10, 90, 26) : btn_Close.SetBounds(110, btn_save.Top, 90, 26)
+        btn_save.Text = "Save" : btn_Close.Text = "Close" : btn_save.BringToFront() : btn_Close.BringToFront()
+        ClientSize = New Size(480, btn_save.Bottom + 10) : AutoScroll = True
+    End Sub
 End Class

@@ -368,7 +368,7 @@ Partial Public Class frm_FinParameter
 
     ''' <summary>
     ''' Loads the stored records for the flag and year. It writes each matching amount and ID into
-    ''' columns E and F of rows 18 to RowsToProtect whose column A flag is 1, then restores the
+    ''' columns E and F of rows 10 to RowsToProtect whose column A flag is 1, then restores the
     ''' radio buttons, the detail text and the fromrow/torow values. getSPECIFIC_CODE has to run
     ''' before deltas is cleared at the end, because it reads the same DataSet.
     ''' </summary>
@@ -381,7 +381,7 @@ Partial Public Class frm_FinParameter
             If deltas.Tables("data") IsNot Nothing Then
                 If deltas.Tables("data").Rows.Count > 0 Then
                     Dim intCmt As Integer
-                    For intCmt = 18 To RowsToProtect
+                    For intCmt = 10 To RowsToProtect
                         If FIND_BOX(Me.AxSpreadsheet1.ActiveSheet.Range("A" & intCmt).Value, "I") = 1 Then
                             ' The row's column G tag, trimmed, is matched against the tagname of
                             ' the loaded records; only the first match is used.

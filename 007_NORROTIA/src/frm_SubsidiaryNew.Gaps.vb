@@ -1,7 +1,8 @@
 ' Members that the pieces of frm_SubsidiaryNew use and no piece declares, written from their callers.
 ' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
 Partial Class frm_SubsidiaryNew
-    Private CheckNew As Object
+    ' The Id a new entry carries: SubsidiaryComp_DALC.Insert inserts Id 0 and updates any other.
+    Private Const CheckNew As Integer = 0
     Private DeleteMSg As Object
     Private DeleteSuccessMsg As Object
     ' The stored text, or "" for a null.
@@ -15,7 +16,7 @@ Partial Class frm_SubsidiaryNew
     End Sub
     Private Sub ResizeListView(ByVal p1 As Object)
     End Sub
-    Private SubsidiaryCoId As Object
+    Private Const SubsidiaryCoId As Integer = CheckNew
     Private Const dbTableNameSubsidiaryComp As String = "SubsidiaryComp"
     Private dlr As System.Windows.Forms.DialogResult
     Private Const fld_S_section As String = "S_Section"

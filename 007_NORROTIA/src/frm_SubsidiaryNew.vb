@@ -65,13 +65,13 @@ Partial Public Class frm_SubsidiaryNew
     End Sub
 
     Private Sub btn_save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_save.Click
-        ' A number above the loaded row count takes the prompt branch while adding a new entry.
-        ' For example, Section 5 with 3 rows and EditCompanyid equal to CheckNew shows the
-        ' question instead of validating and saving. An edit never takes this branch.
-        If Section > TotcCom And EditCompanyid = CheckNew Then
+        ' Once the loaded rows reach the count from the company master, a new entry is saved
+        ' only when the user answers Yes to adding more. An edit never takes this branch.
+        If Section <= TotcCom And EditCompanyid = CheckNew Then
             Dim dlr As System.Windows.Forms.DialogResult
 
             dlr = MessageBox.Show("Total Subsidiary Company Count in General claim:" & Section & ", Do You Want to Add More?", gblPRODUCT_NAME, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+            If dlr = DialogResult.Yes AndAlso IsValidate() Then save_Click()
 
         Else
             If IsValidate() = True Then
