@@ -771,7 +771,6 @@ Partial Class frm_FinancialParameNew
         Me.Controls.Add(Me.rdo_noncontrolinter)
         Me.rdo_noncontrolinf = New WebControl.WebRadioButton()
         Me.Controls.Add(Me.rdo_noncontrolinf)
-        Me.ObJc = New System.Windows.Forms.Form()
         PlaceSavedFields()
         Me.ResumeLayout(False)
     End Sub
@@ -881,5 +880,4 @@ Partial Class frm_FinancialParameNew
     Friend WithEvents rdo_paydividenett As WebControl.WebRadioButton
     Friend WithEvents rdo_noncontrolinter As WebControl.WebRadioButton
     Friend WithEvents rdo_noncontrolinf As WebControl.WebRadioButton
-    Friend WithEvents ObJc As System.Windows.Forms.Form
 End Class

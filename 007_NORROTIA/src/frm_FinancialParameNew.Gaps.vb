@@ -44,6 +44,13 @@ Partial Class frm_FinancialParameNew
         Public Const RPTyName As String = "RPTyName"
     End Class
     Friend frm_tab5 As frm_FinParameterNew
+    ' The set-up sendoption starts with (ObJc.Show(Me)): the screen placed in the middle of the main
+    ' window, as the other screens' sendoption places itself (center_form, CenterForm).
+    Private NotInheritable Class ObJc
+        Public Shared Sub Show(ByVal frm As Form)
+            CenterForm(frm)
+        End Sub
+    End Class
     Friend tp_balancesheet As Object
     Friend tb_bs01 As New TextBox
     Friend tb_bs02 As New TextBox

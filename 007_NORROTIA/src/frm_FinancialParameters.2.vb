@@ -322,7 +322,7 @@ Partial Public Class frm_FinancialParameters
             blnValid = False
             ' Switches to the parameters tab and focuses the box, so the user lands on the figure
             ' to correct.
-            MessageBox.Show("", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("Param45 must match the balance of the accounts.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             tab_Parameters.SelectedTab = tabPage_Parameters
             txt_Param45.Focus()
         Else
@@ -330,16 +330,16 @@ Partial Public Class frm_FinancialParameters
             ' question.
             If Val(txt_Param46.Text) < CW4C Then
                 blnWarning = True
-                msg = ""
+                msg = "Param46 is less than the accounts' figure."
             End If
             ' Example: with CW4C at 1000, a Param46 of 1200 and a Param47 of 150 give 1050, which
             ' differs, so the user is asked even though the first check passed.
             If Val(txt_Param46.Text) - Val(txt_Param47.Text) <> CW4C Then
                 blnWarning = True
-                msg = ""
+                msg = "Param46 less Param47 does not match the accounts' figure."
             End If
             If blnWarning Then
-                Dim result As DialogResult = MessageBox.Show(msg & "", MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                Dim result As DialogResult = MessageBox.Show(msg & " Do you want to save anyway?", MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If result = DialogResult.No Then
                     blnValid = False
                 End If

@@ -128,7 +128,8 @@ Partial Class frm_FinancialParameters
 
     ' One set of controls for the user, the save and the load: each parameter's label carries the tag
     ' the save writes and the load looks up (its own name, Param01 ...), shown beside the box the user
-    ' fills, two parameters a row; the update and close buttons go below them.
+    ' fills, two parameters a row; the update and close buttons go below them, inside the window, which
+    ' scrolls when it is made smaller.
     Private Sub PlaceParameterRows()
         Dim names() As String = Enumerable.Range(1, 48).Select(Function(n) "Param" & n.ToString("00")).ToArray()
         names(40) = "WhereConditionCE" : names(41) = "TrasforXBRL"
@@ -142,6 +143,7 @@ Partial Class frm_FinancialParameters
         lbl_Param41.Tag = names(40) : lbl_Param42.Tag = names(41)
         Btn_Update.SetBounds(10, 40 + 24 * 24 + 10, 90, 26) : Btn_Close.SetBounds(110, Btn_Update.Top, 90, 26)
         Btn_Update.Text = "Update" : Btn_Close.Text = "Close" : Btn_Update.BringToFront() : Btn_Close.BringToFront()
+        ClientSize = New Size(805, Btn_Update.Bottom + 10) : AutoScroll = True
     End Sub
     Private Function ControlNamed(ByVal name As String) As Control
         Dim p = Me.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)

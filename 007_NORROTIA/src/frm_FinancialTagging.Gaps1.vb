@@ -23,7 +23,8 @@ Partial Class frm_FinancialTagging
         Public Shared DirectoryName As Object
         Public Shared SelectFile As Object
         Public Shared FilterOption As Object
-        Public Shared filenamestartindex As Object = "\"
+        ' The separator before a picked file's name: the paths the Open dialog gives here use this machine's.
+        Public Shared filenamestartindex As Object = IO.Path.DirectorySeparatorChar
         Public Shared TableName_WordDocMaster As Object = "CmTxDo"
         Public Shared MessageBoxHeading As Object
         Public Shared MessageSelectExcelFile As Object
