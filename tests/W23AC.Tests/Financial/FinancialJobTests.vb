@@ -45,7 +45,8 @@ Namespace Financial
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait Then
-                    m_Messages.Add(String.Join("|", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                    Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    m_Messages.Add(If(text Is Nothing, String.Join("|", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(text.GetValue(f))))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
@@ -151,12 +152,37 @@ Namespace Financial
         End Sub
 
         <Fact>
-        Public Sub SubsidiaryCountIsTheCompanysOwn()
-            Dim main As New MdiMain
-            Assert.Equal(2, main.GetNoOfSubComp())
+        Public Sub SubsidiariesSaveUpToTheMastersCountThenAskAndShowAgain()
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            ' The count is the company's own: two in its master.
+            Assert.Equal(2, gg_MdiMain.GetNoOfSubComp())
+            ' M5:458 opens the screen with that count.
+            Member(Of ToolStripMenuItem)(gg_MdiMain, "AuditorsReportToolStripMenuItem").PerformClick()
+            Settle()
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_SubsidiaryNew)().Single()
+            m_UnderTest.Add(frm)
+            ' A CIN another row holds is refused; once two are saved, a third is only asked about.
+            For Each cin In {"U12345MH2020PTC000001", "U12345MH2020PTC000001", "U12345MH2020PTC000002", "U12345MH2020PTC000003"}
+                Field(Of TextBox)(frm, "txt_CIN").Text = cin
+                Field(Of TextBox)(frm, "txt_CompName").Text = "Company " & cin.Substring(19)
+                Field(Of ComboBox)(frm, "cmb_Section").SelectedIndex = 1
+                Click(frm, "btn_save")
+            Next
+            Dim saved = Rows("SELECT * FROM SubsidiaryComp ORDER BY Id")
+            Assert.Equal({"U12345MH2020PTC000001", "U12345MH2020PTC000002"}, saved.Cast(Of DataRow)().Select(Function(r) CStr(r("CIN"))))
+            Assert.Equal("A", CStr(saved(0)("FlagC1")))
+            Assert.Contains("Saved Successfully", m_Messages)
+            Assert.Contains("Total Subsidiary Company Count in General claim:2, Do You Want to Add More?", m_Messages)
+
+            ' Reopened as the launcher makes it, the list shows both.
+            Dim again As New frm_SubsidiaryNew
+            again.SendOption(2)
+            Open(again)
+            Assert.Equal(2, Field(Of ListView)(again, "lvw").Items.Count)
+            ' Another company's master holds none.
             CLSCompny.c_CompId = 7
-            Assert.Equal(0, main.GetNoOfSubComp())
-            main.Dispose()
+            Assert.Equal(0, gg_MdiMain.GetNoOfSubComp())
         End Sub
 
         <Fact>
@@ -234,19 +260,25 @@ Namespace Financial
             Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinParameter)().Single()
             m_UnderTest.Add(frm)
             Dim sheet As Object = frm.Controls.Find("AxSpreadsheet1", True)(0)
-            sheet.ActiveSheet.Range("E34").Value = 7
+            ' The user types the amounts into the sheet's cells (E34, then E10 after the first save).
+            Dim cells = DirectCast(DirectCast(sheet, Control).Controls(0), DataGridView)
+            cells.Rows(33).Cells(4).Value = "7"
             Click(frm, "btn_save")
             Dim count = Rows("SELECT * FROM Financial_Parameters").Count
             Assert.True(count > 40)
+            cells.Rows(9).Cells(4).Value = "500"
             Click(frm, "btn_save")
             Assert.Equal(count, Rows("SELECT * FROM Financial_Parameters").Count)
             Assert.Equal(7.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'Card_on_sub' AND FlagC2 = 'AOC-4'")(0)("Amount")))
+            Assert.Equal(500.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'KAM1' AND FlagC2 = 'AOC-4'")(0)("Amount")))
+            Assert.Contains("Record Saved Successfully", m_Messages)
 
             Dim again As New frm_FinParameter
             again.sendoption("AOC-4")
             Open(again)
             sheet = again.Controls.Find("AxSpreadsheet1", True)(0)
             Assert.Equal("7", CStr(sheet.ActiveSheet.Range("E34").Value))
+            Assert.Equal("500", CStr(sheet.ActiveSheet.Range("E10").Value))
         End Sub
 
         <Fact>
@@ -294,15 +326,25 @@ Namespace Financial
             Dim frm As New frm_DetailedProfitLoss
             frm.sendoption("Telecom Business Details")
             Open(frm)
-            Member(Of TextBox)(frm, "txt_forgnXchnGL_currnt_year_a").Text = "2500"
+            ' The boxes on the form: row a's current year, row h's current and row a's previous year.
+            Dim rowH = Member(Of TextBox)(frm, "txt_10009_Cur")
+            Assert.True(rowH.Parent Is frm AndAlso frm.ClientRectangle.Contains(rowH.Bounds) AndAlso frm.ClientRectangle.Contains(Member(Of Button)(frm, "btn_save").Bounds))
+            Member(Of TextBox)(frm, "txt_10002_Cur").Text = "2500"
+            rowH.Text = "10"
+            Member(Of TextBox)(frm, "txt_10002_Pre").Text = "40"
             Press(Member(Of Button)(frm, "btn_save"))
             Press(Member(Of Button)(frm, "btn_save"))
             Assert.Equal(17, Rows("SELECT * FROM tbl_forgn_exchange WHERE Fyear = 2023").Count)
+            Assert.Equal(10.0, CDbl(Rows("SELECT * FROM tbl_forgn_exchange WHERE TagName = 'forgnXchnGL_h'")(0)("Curr_period")))
 
             Dim again As New frm_DetailedProfitLoss
             again.sendoption("Telecom Business Details")
             Open(again)
-            Assert.Equal(2500.0, CDbl(Member(Of TextBox)(again, "txt_forgnXchnGL_currnt_year_a").Text))
+            Assert.Equal(2500.0, CDbl(Member(Of TextBox)(again, "txt_10002_Cur").Text))
+            Assert.Equal(10.0, CDbl(Member(Of TextBox)(again, "txt_10009_Cur").Text))
+            Assert.Equal(40.0, CDbl(Member(Of TextBox)(again, "txt_10002_Pre").Text))
+            ' Row g sums rows a to f.
+            Assert.Equal(2500.0, CDbl(Member(Of TextBox)(again, "txt_10008_Cur").Text))
         End Sub
     End Class
 End Namespace

@@ -17,6 +17,8 @@ Namespace Financial
         Private ReadOnly m_OldPath As String
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Private ReadOnly m_UnderTest As New List(Of Form)
+        ' What the closer closed: each form's type name and its message (or title).
+        Private ReadOnly m_Closed As New List(Of String)
 
         Public Sub New()
             m_Folder = Path.Combine(Path.GetTempPath(), "ParameterJobTests_" & Guid.NewGuid().ToString("N"))
@@ -45,6 +47,8 @@ Namespace Financial
                 If m_UnderTest.Contains(f) OrElse TypeOf f Is frm_wait OrElse Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For
                 ' The format chooser a launcher shows modally: its first choice (Normal), then OK.
                 If TypeOf f Is frm_selectFormat Then Member(Of Button)(f, "btn_OK").PerformClick() : Continue For
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                m_Closed.Add(f.GetType().Name & ":" & If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
             Next
         End Sub
@@ -126,10 +130,14 @@ Namespace Financial
             frm.SendOption("CAPITAL")
             Open(frm)
             Dim first = Member(Of TextBox)(frm, "UltraTextMember1")
-            Assert.True(first.Visible AndAlso first.Top > 0 AndAlso Member(Of Button)(frm, "bndSave").Top > first.Top)
+            Dim save = Member(Of Button)(frm, "bndSave")
+            Assert.True(first.Visible AndAlso first.Top > 0 AndAlso save.Top > first.Top AndAlso frm.ClientRectangle.Contains(save.Bounds))
             first.Text = "900"
-            Member(Of TextBox)(frm, "UltraTextMember4").Text = "900"
-            Press(Member(Of Button)(frm, "bndSave"))
+            ' G3 is G2 times E3.
+            Member(Of TextBox)(frm, "UltraTextMember2").Text = "10"
+            Member(Of TextBox)(frm, "UltraTextMember3").Text = "90"
+            Assert.Equal("900", Member(Of TextBox)(frm, "UltraTextMember4").Text)
+            Press(save)
             Dim saved = Rows("SELECT * FROM CapitalStructure WHERE Fyear = 2023 AND FrmType = 'CAPITAL'")
             Assert.Equal(40, saved.Count)
             Assert.Equal(900.0, CDbl(saved.Cast(Of DataRow)().Single(Function(r) CStr(r("ElementName")) = "E2")("Amount")))
@@ -138,6 +146,8 @@ Namespace Financial
             again.SendOption("CAPITAL")
             Open(again)
             Assert.Equal("900", Member(Of TextBox)(again, "UltraTextMember1").Text)
+            Assert.Equal("10", Member(Of TextBox)(again, "UltraTextMember2").Text)
+            Assert.Equal("900", Member(Of TextBox)(again, "UltraTextMember4").Text)
             Member(Of TextBox)(again, "UltraTextMember9").Text = "0"
             Press(Member(Of Button)(again, "bndSave"))
             Assert.Equal(40, Rows("SELECT * FROM CapitalStructure").Count)
@@ -145,6 +155,8 @@ Namespace Financial
             Member(Of TextBox)(again, "UltraTextMember1").Text = "901"
             Press(Member(Of Button)(again, "bndSave"))
             Assert.Equal(900.0, CDbl(Rows("SELECT * FROM CapitalStructure WHERE ElementName = 'E2'")(0)("Amount")))
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(":Record Saved Successfully"))
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(":E2 must equal G3 + E5 + E6."))
         End Sub
 
         <Fact>
@@ -187,6 +199,9 @@ Namespace Financial
             Settle(1000)
             Dim frm = gg_MdiMain.MdiChildren.OfType(Of frm_FinancialParameNew)().Single()
             m_UnderTest.Add(frm)
+            ' The screen opens alone: no untitled form beside it.
+            Assert.DoesNotContain(m_Closed, Function(m) m.StartsWith("Form:"))
+            Assert.Empty(frm.OwnedForms)
             Dim box = Member(Of TextBox)(frm, "tb_bs01")
             Assert.True(box.Parent Is frm AndAlso box.Top > 0)
             box.Text = "700"
@@ -217,6 +232,7 @@ Namespace Financial
             m_UnderTest.Add(frm)
             Dim box = Member(Of TextBox)(frm, "txt_Param01")
             Assert.True(box.Parent Is frm AndAlso box.Top > 0)
+            Assert.True(frm.ClientRectangle.Contains(Member(Of TextBox)(frm, "txt_Param48").Bounds) AndAlso frm.ClientRectangle.Contains(Member(Of Button)(frm, "Btn_Update").Bounds))
             box.Text = "1200"
             Press(Member(Of Button)(frm, "Btn_Update"))
             Press(Member(Of Button)(frm, "Btn_Update"))
@@ -232,6 +248,7 @@ Namespace Financial
             Member(Of TextBox)(again, "txt_Param45").Text = "5"
             Press(Member(Of Button)(again, "Btn_Update"))
             Assert.Equal(0.0, CDbl(Rows("SELECT * FROM Financial_Parameters WHERE TagName = 'Param45'")(0)("Amount")))
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(":Param45 must match the balance of the accounts."))
         End Sub
 
         <Fact>

@@ -15,16 +15,18 @@ Namespace Financial
 
         Private Const Year As Integer = 2023
         Private ReadOnly m_OldPath As String
+        Private ReadOnly m_Folder As String
+        Private m_PickFile As String
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Private ReadOnly m_UnderTest As New List(Of Form)
 
         Public Sub New()
-            Dim folder = Path.Combine(Path.GetTempPath(), "TaggingJobTests_" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(Path.Combine(folder, "DataBase"))
+            m_Folder = Path.Combine(Path.GetTempPath(), "TaggingJobTests_" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Path.Combine(m_Folder, "DataBase"))
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "CompositionLayer.sql"),
-                      Path.Combine(folder, "DataBase", "CompositionLayer.sql"))
+                      Path.Combine(m_Folder, "DataBase", "CompositionLayer.sql"))
             m_OldPath = DatabaseSetup.DBPath
-            DatabaseSetup.DBPath = Path.Combine(folder, "DataBase", "CompositionLayer.mdb")
+            DatabaseSetup.DBPath = Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb")
             SavedCompany.Save()
             CLSCompny.c_CompId = 1
             Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = Year
@@ -49,10 +51,16 @@ Namespace Financial
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
-        ' Closes every open form that is not under test (message boxes), leaving wait windows alone.
+        ' Closes every open form that is not under test (message boxes), leaving wait windows alone;
+        ' in Mono's Open dialog the file to pick goes into its name box, then Open.
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait AndAlso f.IsHandleCreated AndAlso Not f.IsDisposed Then
+                If m_PickFile IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") AndAlso f.Visible Then
+                    Dim all = f.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)())).ToList()
+                    all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = m_PickFile
+                    m_PickFile = Nothing
+                    all.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                ElseIf Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait AndAlso f.IsHandleCreated AndAlso Not f.IsDisposed Then
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
@@ -129,15 +137,9 @@ Namespace Financial
         End Sub
         <Fact>
         Public Sub OldTaggingShowsTheFiguresTagsASheetCellAndShowsItAgain()
-            ' The statement the user loads into the sheet (stored for the screen and year).
-            Dim book = "<?xml version=""1.0""?><Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""BS""><Table><Row><Cell><Data ss:Type=""String"">Share capital</Data></Cell><Cell><Data ss:Type=""Number"">5100</Data></Cell></Row></Table></Worksheet></Workbook>"
-            Dim doc As New W23ACBLL.WordDocMaster_BLL
-            doc.Data_WordDocMaster.DocName = "bs"
-            doc.Data_WordDocMaster.Document = Text.Encoding.UTF8.GetBytes(book)
-            doc.Data_WordDocMaster.FYear = Year
-            doc.Data_WordDocMaster.FlagC1 = "frm_FinancialTagging"
-            doc.AddWordDocMaster()
-            Assert.True(doc.Insert(1, BrasatiaException.BrasatiaException.getNewObject()))
+            ' The statement the user picks in the Open dialog that Data shows (a workbook in XML Spreadsheet form).
+            Dim book = Path.Combine(m_Folder, "bs.xls")
+            File.WriteAllText(book, "<?xml version=""1.0""?><Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""BS""><Table><Row><Cell><Data ss:Type=""String"">Share capital</Data></Cell><Cell><Data ss:Type=""Number"">5100</Data></Cell></Row></Table></Worksheet></Workbook>")
             ' As U2:174 opens it.
             Dim frm As New frm_FinancialTagging
             frm.SendOption()
@@ -145,7 +147,13 @@ Namespace Financial
             Dim tree = Find(Of AdvancedDataGridView.TreeGridView)(frm, "TreeGridView1")
             Dim node = Figure(tree, "Share capital")
             Assert.Equal(5000.0, CDbl(node.Cells(2).Value))
-            Press(Find(Of Button)(frm, "Button3"))
+            Dim data = Find(Of Button)(frm, "Button3")
+            Dim panel = Find(Of Control)(frm, "Panel1")
+            Assert.True(data.Width >= 60 AndAlso panel.ClientRectangle.Contains(panel.RectangleToClient(data.RectangleToScreen(data.ClientRectangle))))
+            m_PickFile = book
+            Press(data)
+            ' The workbook is kept under its own file name for the screen and year.
+            Assert.Equal("bs.xls", CStr(Rows("SELECT DocName FROM CmTxDo WHERE FlagC1 = 'frm_FinancialTagging' AND FYear = 2023")(0)(0)))
             Dim sheet As Object = Find(Of Control)(frm, "AxSpreadsheet1")
             ' The user clicks the amount cell (B1) of the statement.
             Dim cells = DirectCast(sheet.Controls(0), DataGridView)
@@ -164,6 +172,10 @@ Namespace Financial
             Dim shown = Figure(Find(Of AdvancedDataGridView.TreeGridView)(again, "TreeGridView1"), "Share capital")
             Assert.Equal(5100.0, CDbl(shown.Cells(2).Value))
             Assert.Equal(CStr(saved(0)("ParentElementName")), CStr(shown.Cells(3).Value))
+            ' Data on the reopened screen loads the stored workbook without asking.
+            Press(Find(Of Button)(again, "Button3"))
+            Dim sheetAgain As Object = Find(Of Control)(again, "AxSpreadsheet1")
+            Assert.Contains("Share capital", CStr(sheetAgain.XMLData))
         End Sub
     End Class
 End Namespace
