@@ -2315,6 +2315,7 @@ Partial Class Frm_Share_Capital
         Me.Controls.Add(Me.__ndffc5883aeb580c84ea339b2)
         Me.__n8655173af1ec080de2dae0c6 = New WebControl.WebTextBox()
         Me.Controls.Add(Me.__n8655173af1ec080de2dae0c6)
+        PlaceShareCapital()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents tbxOtherParticipation_Value As WebControl.WebTextBox

@@ -377,7 +377,7 @@ Partial Public Class Frm_Share_Capital
             ' behind it.
             wait.Close()
             Application.DoEvents()
-            MessageBox.Show("", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Data saved successfully.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             wait.Close()
             Application.DoEvents()

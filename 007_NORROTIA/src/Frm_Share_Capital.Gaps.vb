@@ -1,5 +1,6 @@
 ' Members that the pieces of Frm_Share_Capital use and no piece declares, written from their callers.
-' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it.
+' Controls the code reads but the designer lacks are created with the form (As New) and not placed on it;
+' PlaceShareCapital places the boxes the save reads beside their row and column labels.
 Partial Class Frm_Share_Capital
     Private Sub AddRowinMappingControl(ByVal p1 As Object, ByVal p2 As Object, ByVal p3 As Object, ByVal p4 As Object)
     End Sub
@@ -100,11 +101,49 @@ Partial Class Frm_Share_Capital
     End Sub
     ''' <summary>One box from the year's FormMGT7 rows: the value, and the row id in its Tag (so a later save updates it).</summary>
     Private Sub LoadFigure(ByVal strTagid As String, ByVal txt As TextBox)
+        If m_Cells IsNot Nothing Then m_Cells.Add(New KeyValuePair(Of String, TextBox)(strTagid, txt)) : Exit Sub
         If DataSet Is Nothing OrElse Not DataSet.Tables.Contains("FormMGT7") Then Exit Sub
         Dim rows() As DataRow = DataSet.Tables("FormMGT7").Select("TagId = '" & strTagid.Replace("'", "''") & "'")
         If rows.Length = 0 Then Exit Sub
         txt.Text = CStr(subchknull(rows(0)("DataInput"), ""))
         txt.Tag = rows(0)("Id")
+    End Sub
+    Private m_Cells As List(Of KeyValuePair(Of String, TextBox))
+    ''' <summary>
+    ''' Places the figures on a scrollable page: each box the save reads in the row of its section label and
+    ''' the column of its margin label (the labels show their Tags, the keys the figures are saved under),
+    ''' with Save and Close in a bar above.
+    ''' </summary>
+    Private Sub PlaceShareCapital()
+        Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}, bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Controls.Add(bar) : Controls.Add(page) : bar.BringToFront() : page.BringToFront()
+        btnSave.Text = "Save" : btnClose.Text = "Close"
+        btnSave.SetBounds(10, 8, 90, 26) : btnClose.SetBounds(110, 8, 90, 26)
+        bar.Controls.Add(btnSave) : bar.Controls.Add(btnClose)
+        Dim labels As New List(Of Label), rows As New List(Of Label), cols As New List(Of Label)
+        For Each c As Control In Controls
+            If TypeOf c Is Label AndAlso TypeOf c.Tag Is String Then labels.Add(DirectCast(c, Label))
+        Next
+        m_Cells = New List(Of KeyValuePair(Of String, TextBox))
+        LoadValues()
+        For Each cell As KeyValuePair(Of String, TextBox) In m_Cells
+            Dim row As Label = labels.Find(Function(l) CStr(l.Tag) = cell.Key), col As Label = Nothing
+            For Each k As Label In labels
+                For Each r As Label In labels
+                    If cell.Key = CStr(k.Tag) & CStr(r.Tag) Then col = k : row = r
+                Next
+            Next
+            If Not rows.Contains(row) Then rows.Add(row)
+            If col IsNot Nothing AndAlso Not cols.Contains(col) Then cols.Add(col)
+            cell.Value.SetBounds(170 + If(col Is Nothing, 0, cols.IndexOf(col)) * 105, 40 + rows.IndexOf(row) * 28, 100, 22)
+            page.Controls.Add(cell.Value)
+        Next
+        m_Cells = Nothing
+        For Each l As Label In rows.Concat(cols)
+            l.Text = CStr(l.Tag) : l.AutoSize = False
+            If rows.Contains(l) Then l.SetBounds(10, 43 + rows.IndexOf(l) * 28, 160, 22) Else l.SetBounds(170 + cols.IndexOf(l) * 105, 12, 105, 22)
+            page.Controls.Add(l)
+        Next
     End Sub
     ' After a save the year's figures are read again, with their row ids.
     Private Sub ReloadData()

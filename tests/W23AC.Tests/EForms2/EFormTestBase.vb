@@ -82,6 +82,15 @@ Namespace EForms2
             Return DirectCast(p.GetValue(form), T)
         End Function
 
+        ''' <summary>The control shows with a size, inside its container's client area, up to the form.</summary>
+        Protected Shared Sub AssertPlaced(ByVal c As Control)
+            Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0, c.Name)
+            While c.Parent IsNot Nothing AndAlso Not TypeOf c Is Form
+                Assert.True(New Drawing.Rectangle(Drawing.Point.Empty, c.Parent.DisplayRectangle.Size).Contains(c.Bounds), c.Name)
+                c = c.Parent
+            End While
+        End Sub
+
         ''' <summary>Rows of a table in the temp database.</summary>
         Protected Function Rows(ByVal sql As String, Optional ByVal db As String = "CompositionLayer.mdb") As DataTable
             Dim dt As New DataTable
