@@ -31,7 +31,7 @@ Public Class DebenturesTransfer
     ''' </summary>
     Dim LastRowNum As Integer
     ''' <summary>
-    ''' Upper bound of the rows that validateExcelData scans, starting from row 26.
+    ''' Upper bound of the rows that validateExcelData scans, starting from row 26: the sheet's last row.
     ''' </summary>
     Dim rowNumberTrnfer As Integer
     ''' <summary>
@@ -91,7 +91,7 @@ Public Class DebenturesTransfer
         UnProtect_Workbook()
 
         LastRowNum = 128
-        rowNumberTrnfer = 26
+        rowNumberTrnfer = LastRowNum
         firstRowNum = 25
         rowNumber = Util.UserFyearNum
         flag = "W231000"
@@ -204,7 +204,7 @@ Public Class DebenturesTransfer
                 mgt7BLL.DataDebentureTransfer.Id = CLng(CheckNull(AxSpreadsheet1.ActiveSheet.Range("A" & rowNum).Value, "O"))
                 ' Regdate is set only when column B has text, so a blank date leaves the property
                 ' as it was from the previous row.
-                If CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & rowNum).Value, "S").Trim.Length > 0 Then mgt7BLL.DataDebentureTransfer.Regdate = Convert.ToInt64(UtilHelper.DateToNumber(CDate(CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & rowNum).Value, "S"))))
+                If CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & rowNum).Value, "S").Trim.Length > 0 Then mgt7BLL.DataDebentureTransfer.Regdate = Convert.ToInt64(UtilHelper.DateToNumber(CDate(SheetDate(CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & rowNum).Value, "S")))))
                 mgt7BLL.DataDebentureTransfer.TransferType = CStr(CheckNull(AxSpreadsheet1.ActiveSheet.Range("D" & rowNum).Value, "S"))
                 ' Each of the four column D codes picks a FlagC1 label. Any other value leaves
                 ' FlagC1 unchanged from the previous row.
@@ -244,8 +244,8 @@ Public Class DebenturesTransfer
     End Sub
 
     ''' <summary>
-    ''' Clears 13 columns in rows 25 to LastRowNum, then writes one stored record every third row
-    ''' starting at 25. For example, the first three records land on rows 25, 28 and 31.
+    ''' Clears 13 columns in rows 25 to LastRowNum, then writes one stored record a row from row 26,
+    ''' where getFromExcel reads them. For example, the first three records land on rows 26, 27 and 28.
     ''' </summary>
     Private Sub fillExcelWorkbookDataBBL()
         Dim count As Integer
@@ -265,7 +265,7 @@ Public Class DebenturesTransfer
             AxSpreadsheet1.ActiveSheet.Range("C" & rowNum002).Value = ""
 
         Next
-        count = 25
+        count = 26
 
 
         If Not DataDebTransfer Is Nothing Then
@@ -307,7 +307,7 @@ Public Class DebenturesTransfer
 
                     ' This step runs even when a row's writes throw and the error is swallowed, so
                     ' one bad record does not shift the records after it.
-                    count = count + 3
+                    count = count + 1
                 Next
             End If
         End If
@@ -316,7 +316,7 @@ Public Class DebenturesTransfer
     ''' <summary>
     ''' Returns True only when every scanned row passes. Each failure shows a message, selects the
     ''' offending cell and exits with the default False. The loop covers rows 26 to rowNumberTrnfer,
-    ''' which is set to 26, so one row is checked.
+    ''' the sheet's last row.
     ''' </summary>
     Function validateExcelData() As Boolean
         Dim valid As Boolean = False
@@ -338,7 +338,7 @@ Public Class DebenturesTransfer
                 ' exception in one is swallowed and the loop carries on to the next.
                 If Not AxSpreadsheet1.ActiveSheet.Range("B" & i).Value Is Nothing Then
 
-                    If IsValidDate(CStr(CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value, "S"))) Then
+                    If IsValidDate(SheetDate(CheckNull(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value, "S"))) Then
                     Else
                         MessageBox.Show("Invalid date At row " & i, Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.AxSpreadsheet1.ActiveSheet.Range("B" & i).Select()
@@ -355,7 +355,7 @@ Public Class DebenturesTransfer
 
                     ' Both comparisons are inclusive, so a date equal to the start or the end of
                     ' the financial year passes.
-                    If startdateFinancialyear <= UtilHelper.DateToNumber(CDate(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value)) And enddateFinancialyear >= UtilHelper.DateToNumber(CDate(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value)) Then
+                    If startdateFinancialyear <= UtilHelper.DateToNumber(CDate(SheetDate(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value))) And enddateFinancialyear >= UtilHelper.DateToNumber(CDate(SheetDate(AxSpreadsheet1.ActiveSheet.Range("B" & i).Value))) Then
                     Else
                         MessageBox.Show("Date can not less than Start Balance Sheet Date And Greater than End Balance Sheet Date", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.AxSpreadsheet1.ActiveSheet.Range("B" & i).Select()

@@ -18,36 +18,40 @@ Namespace EForms2
         End Function
 
         <Fact>
-        Public Sub DebenturesTransferSavesADatedRowForTheYearAndShowsItAgain()
+        Public Sub DebenturesTransferSavesItsDatedRowsForTheYearAndShowsThemAgain()
             Dim f = OpenDebentures()
             Dim sheet = Member(Of Object)(f, "AxSpreadsheet1").ActiveSheet
-            ' A date after the year chosen (April 2023 to March 2024) is refused.
-            sheet.Range("B26").Value = "2024-04-01"
+            ' Dates are read as the sheet shows them (dd/MM/yyyy): 1 April 2024 is after the year chosen.
+            sheet.Range("B26").Value = "01/04/2024"
+            sheet.Range("D26").Value = "11002001"
             Field(Of Button)(f, "btn_save").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("Greater than End Balance Sheet Date"))
-            sheet.Range("B26").Value = "2024-03-31"
-            sheet.Range("D26").Value = "11002001"
+            sheet.Range("B26").Value = "31/03/2024"
             sheet.Range("J26").Value = "10"
             sheet.Range("L26").Value = "Ram"
+            sheet.Range("B27").Value = "15/06/2023"
+            sheet.Range("D27").Value = "11002003"
+            sheet.Range("L27").Value = "Sita"
             Field(Of Button)(f, "btn_save").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("saved succesfully"))
-            Dim saved = Rows("SELECT FlagN1, Regdate FROM tbl_FormMGT7_Debenture")
-            Assert.Equal(1, saved.Rows.Count)
+            Dim saved = Rows("SELECT FlagN1, Regdate FROM tbl_FormMGT7_Debenture ORDER BY Regdate")
+            Assert.Equal(2, saved.Rows.Count)
             Assert.Equal(2023L, CLng(saved.Rows(0)("FlagN1")))
-            Assert.Equal(20240331L, CLng(saved.Rows(0)("Regdate")))
+            Assert.Equal({20230615L, 20240331L}, saved.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Regdate"))))
             f.Close()
 
-            ' Reopened, the saved answers choose the sheet again and it shows the saved row.
-            Dim g As New DebenturesTransfer
-            g.Sendoption()
-            Open(g)
-            Assert.True(Field(Of RadioButton)(g, "rb_dettailsbeingNO").Checked)
-            Assert.True(Field(Of RadioButton)(g, "rb_SeparateNO").Checked)
+            ' Reopened, the saved answers choose the sheet again and it shows the rows where they were typed;
+            ' a changed row saved again is updated.
+            Dim g = OpenDebentures()
             Dim again = Member(Of Object)(g, "AxSpreadsheet1").ActiveSheet
-            Assert.Equal("11002001", CStr(again.Range("D25").Value))
-            Assert.Equal("Ram", CStr(again.Range("L25").Value))
+            Assert.Equal("Ram|Sita", CStr(again.Range("L26").Value) & "|" & CStr(again.Range("L27").Value))
+            Assert.Equal("'15/06/2023", CStr(again.Range("B27").Value))
+            again.Range("L27").Value = "Gita"
+            Field(Of Button)(g, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({"Gita", "Ram"}, Rows("SELECT TranferoeFName FROM tbl_FormMGT7_Debenture ORDER BY TranferoeFName").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         End Sub
         <Fact>
         Public Sub AdditionalDetailsListsTheSavedDirectorsAndAcceptsOneChosen()
@@ -70,21 +74,29 @@ Namespace EForms2
             Dim f As New Frm_Share_Capital
             f.Sendopetion()
             Open(f)
-            Member(Of TextBox)(f, "txtNoofAuthorised_D1").Text = "1000"
+            ' Each box the save reads sits on the page, in its own place beside its labels.
+            Dim boxes = {"txtNoofAuthorised_D1", "txtNominalValue_of_Each_Share_D2", "txtNumberOfEachShare_D26"}.Select(Function(n) Member(Of TextBox)(f, n)).ToList()
+            boxes.ForEach(Sub(b) AssertPlaced(b))
+            Assert.Equal(3, boxes.Select(Function(b) b.Bounds).Distinct().Count())
+            AssertPlaced(Member(Of Button)(f, "BtnSave"))
+            boxes(0).Text = "1000" : boxes(2).Text = "77"
             Member(Of Button)(f, "BtnSave").PerformClick()
             Pump()
-            Dim saved = Rows("SELECT Fyear, DataInput FROM frmMGT7 WHERE TagId = 'NoOfAuthorisedShares'")
-            Assert.Equal("1000", CStr(saved.Rows(0)("DataInput")))
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Data saved successfully."))
+            Dim saved = Rows("SELECT Fyear, TagId, DataInput FROM frmMGT7 WHERE DataInput <> '' ORDER BY TagId")
+            Assert.Equal({"NoOfAuthorisedShares=1000", "PreferenceShare3_SharesToBeIssued=77"}, saved.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(1)) & "=" & CStr(r(2))))
             Assert.Equal(2023L, CLng(saved.Rows(0)("Fyear")))
             ' Saved again, the figures update their rows; reopened, they are shown.
+            boxes(0).Text = "1200"
             Member(Of Button)(f, "BtnSave").PerformClick()
             Pump()
-            Assert.Equal(1, Rows("SELECT * FROM frmMGT7 WHERE TagId = 'NoOfAuthorisedShares'").Rows.Count)
+            Assert.Equal(26, Rows("SELECT * FROM frmMGT7").Rows.Count)
             f.Close()
             Dim g As New Frm_Share_Capital
             g.Sendopetion()
             Open(g)
-            Assert.Equal("1000", Member(Of TextBox)(g, "txtNoofAuthorised_D1").Text)
+            Assert.Equal("1200", Member(Of TextBox)(g, "txtNoofAuthorised_D1").Text)
+            Assert.Equal("77", Member(Of TextBox)(g, "txtNumberOfEachShare_D26").Text)
         End Sub
     End Class
 End Namespace
