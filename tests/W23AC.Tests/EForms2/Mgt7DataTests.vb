@@ -20,6 +20,7 @@ Namespace EForms2
         <Fact>
         Public Sub DebenturesTransferSavesItsDatedRowsForTheYearAndShowsThemAgain()
             Dim f = OpenDebentures()
+            AssertPlaced(Field(Of Button)(f, "btn_save"))
             Dim sheet = Member(Of Object)(f, "AxSpreadsheet1").ActiveSheet
             ' Dates are read as the sheet shows them (dd/MM/yyyy): 1 April 2024 is after the year chosen.
             sheet.Range("B26").Value = "01/04/2024"
