@@ -600,9 +600,9 @@ Public Class FormINC_DALC
         Return BoolCmpny
     End Function
     ''' <summary>
-    ''' Updates an existing subscriber and its two Address rows in one transaction. The list layout
-    ''' differs from InsertSub: 0 subscriber, 1 office Address, 2 residential Address. Link rows are
-    ''' not touched, because the address keys they hold stay the same.
+    ''' Updates an existing subscriber and its two Address rows in one transaction. The list is laid out
+    ''' as for InsertSub: 0 subscriber, 1 registered office Address, 3 authorised person's Address (2 and 4
+    ''' are their link rows, not touched, because the address keys they hold stay the same).
     ''' </summary>
     Public Function UpdateSub(ByVal alist_Company As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim SubscriberObj As Tbl_patiSubscriber
@@ -634,10 +634,10 @@ Public Class FormINC_DALC
                             If DatabaseSetup.GetUpdateQuery(OFfAddObj, ComObj, "Tbl_Address") Then
                                 If Connection.ExecuteNonQuery(ComObj) > 0 Then
                                     ComObj = New OleDbCommand
-                                    ' Position 2 is the residential Address, updated in the same
-                                    ' table only after the office address update affected at least
-                                    ' one row.
-                                    SubscriberAddObj = alist_Company.Item(2)
+                                    ' Position 3 is the authorised person's Address, updated in the
+                                    ' same table only after the office address update affected at
+                                    ' least one row.
+                                    SubscriberAddObj = alist_Company.Item(3)
 
                                     If DatabaseSetup.GetUpdateQuery(SubscriberAddObj, ComObj, "Tbl_Address") Then
                                         If Connection.ExecuteNonQuery(ComObj) > 0 Then
@@ -1147,12 +1147,21 @@ Public Class FormINC_DALC
                 ' Tbl_SubscroffAddress.
                 i = ParamList.Add("Tbl_SubscriberAddress  where SubscriberMasterId= " & Id)
                 i = Tabld.Add("Tbl_SubscroffAddress")
-                i = ParamList.Add("Tbl_Address where ID in (select AddressId from  Tbl_SubscriberAddress where SubscriberMasterId= " & Id)
+                i = ParamList.Add("Tbl_Address where ID in (select AddressId from  Tbl_SubscriberAddress where SubscriberMasterId= " & Id & ")")
                 i = Tabld.Add("Tbl_Address")
                 ' Office links for this subscriber from Tbl_SubscrOffAddress are loaded under the
                 ' name Tbl_SubscrAddress.
                 i = ParamList.Add("Tbl_SubscrOffAddress  where SubscrieroffMasterId= " & Id)
                 i = Tabld.Add("Tbl_SubscrAddress")
+                ' The subscriber (under the names the screen reads), its registered office address and its
+                ' authorised person's address, as InsertSub links them.
+                ComObj.Parameters.AddWithValue("Id", Id)
+                i = ParamList.Add("SELECT *, Categary AS Category, PromiterFirstName AS FirstName FROM Tbl_Subscriber WHERE Id = ?")
+                i = Tabld.Add("Subscriber")
+                i = ParamList.Add("SELECT *, StateId AS State FROM Tbl_Address WHERE Id IN (SELECT AddressId FROM Tbl_SubscrAddress WHERE SubscriberMasterId = ?)")
+                i = Tabld.Add("regoffice")
+                i = ParamList.Add("SELECT * FROM Tbl_Address WHERE Id IN (SELECT AddressId FROM Tbl_SubscroffAddress WHERE SubscrieroffMasterId = ?)")
+                i = Tabld.Add("AuthorisedPersonAdd")
                 ComObj.CommandType = CommandType.TableDirect
                 ' All three filtered tables load in one call; failure leaves the empty DataSet.
                 ds = Connection.GetDataSet(ComObj, ParamList, Tabld)

@@ -73,12 +73,11 @@ Partial Public Class FrmNonIndividual
         BllAuth.Data_Nomination.OcupationArea = txtOccupationArea.Text
         BllAuth.Data_Nomination.PAN = txtPan.Text
         BllAuth.Data_Nomination.FlagC2 = txtFlag2.Text
-        ' The share counts and amounts are passed as raw text; this code does no numeric parsing
-        ' on them.
-        BllAuth.Data_Nomination.EquitySubShare = txtEquitySubShare.Text
-        BllAuth.Data_Nomination.EquityAmtShare = txtEquityAmtShare.Text
-        BllAuth.Data_Nomination.PrefanceNumShare = txtPrefanceNumShare.Text
-        BllAuth.Data_Nomination.PrefanceAmtShare = txtPrefanceAmtShare.Text
+        ' The share counts and amounts are read as the add does: an empty box is 0.
+        BllAuth.Data_Nomination.EquitySubShare = CDbl(WebcontrolCS.UIObjectMethods.NullToValue(txtEquitySubShare.Text, "0"))
+        BllAuth.Data_Nomination.EquityAmtShare = CDbl(WebcontrolCS.UIObjectMethods.NullToValue(txtEquityAmtShare.Text, "0"))
+        BllAuth.Data_Nomination.PrefanceNumShare = CDbl(WebcontrolCS.UIObjectMethods.NullToValue(txtPrefanceNumShare.Text, "0"))
+        BllAuth.Data_Nomination.PrefanceAmtShare = CDbl(WebcontrolCS.UIObjectMethods.NullToValue(txtPrefanceAmtShare.Text, "0"))
         ' Each Add call comes after its whole group of assignments, so the data object is complete
         ' before it is handed on; moving a call earlier would pass fields that are only partly
         ' filled.

@@ -1,11 +1,13 @@
 ' Members that the pieces of FrmNonIndividual use and no piece declares, written from their callers.
 ' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
-' function hands back its first argument, and a Sub does nothing.
+' function hands back its first argument, and a Sub does nothing. PlaceSubscriber places the controls
+' the add, the load and the save of a subscriber use.
 Partial Class FrmNonIndividual
     Friend NotInheritable Class StoredProcedure
-        Public Shared Subscriber As Object
-        Public Shared regoffice As Object
-        Public Shared AuthorisedPersonAdd As Object
+        ' The tables the data layer returns for one subscriber (FormINC_DALC.Get_Nominationdata).
+        Public Shared Subscriber As Object = "Subscriber"
+        Public Shared regoffice As Object = "regoffice"
+        Public Shared AuthorisedPersonAdd As Object = "AuthorisedPersonAdd"
     End Class
     Friend NotInheritable Class StoredProcedureDBColumns
         Public Shared id As Object
@@ -15,9 +17,11 @@ Partial Class FrmNonIndividual
         Public Shared Function FillQualification(ParamArray args() As Object) As Object
             Return If(args.Length > 0, args(0), Nothing)
         End Function
-        ' Fills a combo with the state names (FillStateCombo).
+        ' Fills a combo with the state names (FillStateCombo); the screen reads a state's id through ItemData1.
         Public Shared Sub FillState(ByVal cmb As ComboBox)
             FillStateCombo(cmb)
+            Dim web As WebControl.WebCombo = DirectCast(cmb, WebControl.WebCombo)
+            web.ItemData1.Clear() : web.ItemData1.AddRange(web.ItemData)
         End Sub
         ' Fills a combo with the country names (FillCountryCombo).
         Public Shared Sub FillCountry(ByVal cmb As ComboBox)
@@ -32,7 +36,10 @@ Partial Class FrmNonIndividual
         Return If(args.Length > 0, args(0), Nothing)
     End Function
     Friend MessageSystem As Object
+    ' The entries of the subscriber chosen are emptied, and with them its ids, so a save updates no row.
     Friend Sub ClearControls(ParamArray args() As Object)
+        ClearBoxes(m_EditBoxes)
+        NominarID = 0 : authaddressId = 0 : authPersonAddId = 0
     End Sub
     Friend NotInheritable Class GeneralMaster
         ' The country name for a stored country (id or name).
@@ -48,12 +55,14 @@ Partial Class FrmNonIndividual
             Return StateCountry.GetStateName(CStr(state).Trim)
         End Function
     End Class
+    ' After an add the new subscriber's entries are emptied.
     Friend Sub CleanNonsubcreate(ParamArray args() As Object)
+        ClearBoxes(m_AddBoxes)
     End Sub
     Friend Sub Texfieldenabled(ParamArray args() As Object)
     End Sub
     Friend NotInheritable Class MessageBoxDetails
-        Public Shared SaveMsg As Object
+        Public Shared SaveMsg As Object = "Subscriber details saved."
     End Class
     Friend Sub OnclickEventCode(ParamArray args() As Object)
     End Sub
@@ -80,7 +89,10 @@ Partial Class FrmNonIndividual
     End Sub
     Friend Sub FillCmp(ParamArray args() As Object)
     End Sub
+    ' Shows the subscriber chosen in the list (SelectSubid): its rows are read and SelectSidEvent puts them in the entries.
     Friend Sub UIGetSubscribers(ParamArray args() As Object)
+        _dataset = New W23ACBLL.FormNoINC_BLL().GetFrom_Nomination(CLSCompny.c_CompId, SelectSubid)
+        SelectSidEvent(Nothing, EventArgs.Empty)
     End Sub
     Friend NotInheritable Class clsComm
         ' True when the text is a number (e.g. "1500" or "12.5").
@@ -102,4 +114,60 @@ Partial Class FrmNonIndividual
             Return value
         End Function
     End Class
+End Class
+
+Partial Class FrmNonIndividual
+    ' The entries a new subscriber is added from (btnCreate_Click), and those the subscriber chosen is shown
+    ' in (SelectSidEvent) and saved from (SaveNomination).
+    Private ReadOnly m_AddBoxes() As String = ("cmbNomineeFunding txtCIN TxtBodyCorporateName TxtFnameNonINC TxtMnameNonInc " &
+        "TxtLnameNonINC txtF1fniNon txtM1MniNon txtS1SNniNon cmbGenderNonINC txtPlaceOfBirth cmbNationlity cmbQualification " &
+        "cmbNomineeInsDOB cmbNomineeCategory txtPanNumberNonInc TxtNomineeSnameofNon TxtdirIndirSubscriber TxtEquitynomshareNonINC " &
+        "TxtEquityAmtNom TxtPrefenancesNon TxtPrefnceAmtNon txtRegoffadd1 txtRegOffadd2 cmbRegState txtCity txtPhoneCode " &
+        "txtPhoneNonINC cmbCountry txtFaxNonInd TxtPincde txtEmailNonInd txtAuthrdPrsnNonINC1 txtAuthrdPrsnNonINC2 cmbAuthcountry " &
+        "cmbAuthState TxtAuthptrsnCode txtPhoneauthPerson txtAuthrizedCity TxtAuthrdPrsnFax TxtAuthrdEmail TxtMobileNon TxtauthrdPin").Split(" "c)
+    Private ReadOnly m_EditBoxes() As String = ("CmbCategory txtCompany_CIN txtBodyCorporate txtFirstName txtMiddleName txtSurName " &
+        "txtFFirstName txtFMiddleName txtFSur txtPlacebirth CmbGender CmbNationality CmbQualicfation DtpDoB CmbOccupationtype " &
+        "txtOccupationArea txtPan txtFlag2 txtEquitySubShare txtEquityAmtShare txtPrefanceNumShare txtPrefanceAmtShare " &
+        "txtRegistAddLine1 txtRegistAddLine2 cmbRegisterCity txtIndiPhoneRegister txtRegisterPhone CmbRegisterCountry txtRegisterFax " &
+        "txtNonRegisterPin txtRegisteEmail txtAuthPrsnLine1 txtAuthPrsnLine2 txtPhonecod txtAuthPrsnPhone TxtAuthPrsnCity " &
+        "txtAuthPrsnFax txtAuthPrsnEmail txtAuthPrsnMobile txtnoindPin").Split(" "c)
+
+    Private Function Entry(ByVal name As String) As Control
+        Return DirectCast(GetType(FrmNonIndividual).GetProperty(name, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control)
+    End Function
+
+    Private Sub ClearBoxes(ByVal names() As String)
+        For Each n As String In names
+            If TypeOf Entry(n) Is TextBoxBase OrElse TypeOf Entry(n) Is ComboBox Then Entry(n).Text = ""
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Places, on a scrolling page, the subscriber list (double-click one to show it), the list whose
+    ''' double-click fills the selection lists, and the entries: those a subscriber is added from on the left,
+    ''' those the subscriber chosen is shown in and saved from on the right, each beside a label with its
+    ''' name; Add Subscriber, Save, Delete and Close in a bar above.
+    ''' </summary>
+    Private Sub PlaceSubscriber()
+        Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}, bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
+        Controls.Add(bar) : Controls.Add(page) : bar.BringToFront() : page.BringToFront()
+        btnAddSubscriber.Text = "Add Subscriber" : cmdSave.Text = "Save" : btnDeleteSubscr.Text = "Delete" : btnClose.Text = "Close"
+        Dim x As Integer = 10
+        For Each b As Button In {btnAddSubscriber, cmdSave, btnDeleteSubscr, btnClose}
+            b.SetBounds(x, 8, 120, 26) : bar.Controls.Add(b) : x += 130
+        Next
+        ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : lstNonInd.SetBounds(640, 30, 300, 80)
+        page.Controls.Add(ListView_Sub) : page.Controls.Add(lstNonInd) : page.Controls.Add(New Label With {.Text = "lstNonInd", .Bounds = New Rectangle(640, 10, 300, 18)})
+        ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one.
+        For Each n As String In "Combo_PSC_PoModVot cmbPSC_Title cmbPSC_Country cmbPsc_Desintigs CmbTrans_Desigs_S cmbTrans_DesigTo_Sub cmbTrans_Desig_Three cmbTrans_Title_Three cmbTrans_Country_Three".Split(" "c)
+            DirectCast(Entry(n), ComboBox).Items.Add("")
+        Next
+        For Each names() As String In {m_AddBoxes, m_EditBoxes}
+            For i As Integer = 0 To names.Length - 1
+                Dim box As Control = Entry(names(i)), left As Integer = If(names Is m_AddBoxes, 10, 640) + (i \ 22) * 310, top As Integer = 130 + (i Mod 22) * 26
+                box.Name = names(i) : box.SetBounds(left + 155, top - 3, 150, 22)
+                page.Controls.Add(New Label With {.Text = names(i), .Bounds = New Rectangle(left, top, 150, 18)}) : page.Controls.Add(box)
+            Next
+        Next
+    End Sub
 End Class

@@ -937,6 +937,7 @@ Partial Class FrmNonIndividual
         Me.Controls.Add(Me.txtPSC_Mname)
         Me.cmbPSC_Title = New WebControl.WebCombo()
         Me.Controls.Add(Me.cmbPSC_Title)
+        PlaceSubscriber()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cmbQualification As WebControl.WebCombo

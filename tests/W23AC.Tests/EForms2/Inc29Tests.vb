@@ -92,20 +92,54 @@ Namespace EForms2
             Assert.Equal("1000", Member(Of TextBox)(g, "TextCapitalSdm").Text)
         End Sub
         <Fact>
-        Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
+        Public Sub NonIndividualSubscriberIsAddedShownWhenChosenAndUpdated()
             Dim f As New FrmNonIndividual
             f.Sendoption()
             Open(f)
-            Member(Of TextBox)(f, "TxtBodyCorporateName").Text = "Beta Ltd"
+            ' Saved with none chosen, nothing is written.
+            Member(Of Button)(f, "cmdSave").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM Tbl_Subscriber").Rows.Count)
+            ' The selection lists are filled by a double-click on their list.
+            DoubleClick(Member(Of ListView)(f, "lstNonInd"))
+            For Each entry In {"TxtBodyCorporateName=Beta Ltd", "TxtFnameNonINC=Asha", "TxtEquitynomshareNonINC=500", "txtRegoffadd1=1 Hill Road", "txtAuthrdPrsnNonINC1=2 Lake View"}
+                Dim box = Field(Of TextBox)(f, entry.Split("="c)(0))
+                AssertPlaced(box)
+                box.Text = entry.Split("="c)(1)
+            Next
+            Field(Of ComboBox)(f, "cmbRegState").SelectedIndex = 2
+            AssertPlaced(Member(Of Button)(f, "btnAddSubscriber"))
             Member(Of Button)(f, "btnAddSubscriber").PerformClick()
             Pump()
-            Assert.Equal("Beta Ltd", CStr(Rows("SELECT bodycorporate FROM Tbl_Subscriber").Rows(0)(0)))
-            Dim listed = Member(Of ListView)(f, "ListView_Sub").Items
-            Assert.Equal("Beta Ltd", listed(0).Text)
-            Assert.Equal("1", listed(0).SubItems(3).Text)
-            Member(Of Button)(f, "btnSave").PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Subscriber successfully registered!"))
+            Assert.Equal("", Field(Of TextBox)(f, "TxtBodyCorporateName").Text)
+            Assert.Equal("Beta Ltd|Asha|500", String.Join("|", Rows("SELECT bodycorporate, PromiterFirstName, EquitySubShare FROM Tbl_Subscriber").Rows(0).ItemArray))
+            f.Close()
+
+            ' Reopened, the subscriber chosen in the list is shown; a change saved updates it.
+            Dim g As New FrmNonIndividual
+            g.Sendoption()
+            Open(g)
+            Dim list = Member(Of ListView)(g, "ListView_Sub")
+            Assert.Equal("Beta Ltd", list.Items(0).Text)
+            list.Items(0).Selected = True
+            DoubleClick(list)
+            Assert.Equal("Beta Ltd|Asha|500|1 Hill Road|2 Lake View|3", String.Join("|", {"txtBodyCorporate", "txtFirstName", "txtEquitySubShare", "txtRegistAddLine1", "txtAuthPrsnLine1"}.Select(Function(n) Field(Of Control)(g, n).Text)) & "|" & CStr(Rows("SELECT StateId FROM Tbl_Address WHERE Line1 = '1 Hill Road'").Rows(0)(0)))
+            Field(Of TextBox)(g, "txtFirstName").Text = "Usha"
+            Field(Of TextBox)(g, "txtAuthPrsnLine1").Text = "9 Lake View"
+            Member(Of Button)(g, "cmdSave").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Subscriber details saved."))
+            Assert.Equal("Usha", CStr(Rows("SELECT PromiterFirstName FROM Tbl_Subscriber").Rows.Cast(Of DataRow).Single()(0)))
+            Assert.Equal(1, Rows("SELECT * FROM Tbl_Address WHERE Line1 = '9 Lake View'").Rows.Count)
+            Member(Of Button)(g, "btnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
+        End Sub
+
+        Private Shared Sub DoubleClick(ByVal c As Control)
+            c.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Pump()
         End Sub
     End Class
 End Namespace
