@@ -120,13 +120,13 @@ Partial Public Class FormNoINC
     End Sub
 
     ''' <summary>
-    ''' Fetches the filing record for the current company and mVasRecordID into dsFromINC. If
+    ''' Fetches the filing record for the current company and mVasRecordID into objDs_FormINC, where the Fill helpers read it. If
     ''' mVasRecordID was never set, it is passed at its default value.
     ''' </summary>
     Private Sub LoadFromINC()
-        Dim mFormBLL As W23ACBLL.FormNoINC_BLL, dsFromINC As DataSet
+        Dim mFormBLL As W23ACBLL.FormNoINC_BLL
         mFormBLL = New W23ACBLL.FormNoINC_BLL
-        dsFromINC = mFormBLL.GetFrom_INC(mData.Comp_Code, mVasRecordID)
+        objDs_FormINC = mFormBLL.GetFrom_INC(mData.Comp_Code, mVasRecordID)
         mFormBLL = Nothing
     End Sub
 

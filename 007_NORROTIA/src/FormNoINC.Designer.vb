@@ -639,6 +639,7 @@ Partial Class FormNoINC
         Me.Controls.Add(Me.Btn_ClickHL)
         Me.cboSubwork = New WebControl.WebCombo()
         Me.Controls.Add(Me.cboSubwork)
+        PlaceNoInc()
         Me.ResumeLayout(False)
     End Sub
     Friend WithEvents cboSubwork As WebControl.WebCombo

@@ -5478,3 +5478,5 @@ CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [audito
 CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMas];
 CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
 CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];
+-- Certificate of no INC (FormNoINC): its Fill helpers find a saved answer by its tag in a TAG column.
+ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) VIRTUAL;

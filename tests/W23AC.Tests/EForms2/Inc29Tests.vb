@@ -57,13 +57,32 @@ Namespace EForms2
         End Sub
 
         <Fact>
-        Public Sub CertificateOfNoIncSavesForTheCompanyWorkedOn()
+        Public Sub CertificateOfNoIncSavesItsEntriesAndShowsThemWhenReopened()
             Dim f As New FormNoINC
             f.SendOption()
             Open(f)
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()
-            Assert.Single(m_Closed)
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Data saved successfully."))
+            Dim count = Rows("SELECT * FROM Tbl_27INC").Rows.Count
+            Assert.True(count > 90)
+            Dim memo = Field(Of TextBox)(f, "Txt_memo"), stamp = Member(Of RadioButton)(f, "rub_stampN")
+            AssertPlaced(memo) : AssertPlaced(stamp) : AssertPlaced(Member(Of Button)(f, "btn_save"))
+            memo.Text = "Memo 12"
+            stamp.Checked = True
+            Field(Of CheckBox)(f, "chkOther").Checked = True
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            ' Saved again, the entries update their rows.
+            Assert.Equal(count, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
+            Assert.Equal("Memo 12|2|1", String.Join("|", {"Txt_memo", "rub_stampY", "chkOther"}.Select(Function(t) CStr(Rows("SELECT DataInput FROM Tbl_27INC WHERE TagValue = '" & t & "'").Rows(0)(0)))))
+            f.Close()
+            Dim g As New FormNoINC
+            g.SendOption()
+            Open(g)
+            Assert.Equal("Memo 12", Field(Of TextBox)(g, "Txt_memo").Text)
+            Assert.True(Member(Of RadioButton)(g, "rub_stampN").Checked)
+            Assert.True(Field(Of CheckBox)(g, "chkOther").Checked)
         End Sub
         <Fact>
         Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYearAndShowsThemAgain()
