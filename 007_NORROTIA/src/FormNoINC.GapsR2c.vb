@@ -67,7 +67,7 @@ Partial Public Class FormNoINC
 
     ''' <summary>
     ''' Places every entry the save queues on a scrolling page, three to a row, each beside a label showing its
-    ''' name (its key); each choice of radio buttons shares one row. Search (show the saved entries), Save and
+    ''' name (its key); each choice of radio buttons, last, has a row to itself. Search (show the saved entries), Save and
     ''' Close are in a bar above. A new entry's row id is 0.
     ''' </summary>
     Private Sub PlaceNoInc()
@@ -85,13 +85,15 @@ Partial Public Class FormNoINC
             Dim choice As New Panel, names() As String = group.Split(" "c)
             For i As Integer = 0 To names.Length - 1
                 Dim rb As RadioButton = DirectCast(GetType(FormNoINC).GetProperty(names(i), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), RadioButton)
-                rb.Text = names(i) : rb.SetBounds(i * 85, 0, 85, 22) : choice.Controls.Add(rb)
+                rb.Text = names(i) : rb.SetBounds(i * 150, 0, 150, 22) : choice.Controls.Add(rb)
             Next
             m_Entries.Add(New KeyValuePair(Of Label, Control)(New Label With {.Text = names(0), .Tag = names(0)}, choice))
         Next
+        Dim plain As Integer = m_Entries.FindIndex(Function(e) e.Value.Controls.Count > 0)
         For i As Integer = 0 To m_Entries.Count - 1
             Dim lbl As Label = m_Entries(i).Key, box As Control = m_Entries(i).Value
-            lbl.SetBounds(10 + (i Mod 3) * 420, 13 + (i \ 3) * 28, 150, 20) : box.SetBounds(lbl.Left + 155, lbl.Top - 3, 255, 22)
+            If i < plain Then lbl.SetBounds(10 + (i Mod 3) * 420, 13 + (i \ 3) * 28, 150, 20) Else lbl.SetBounds(10, 13 + ((plain + 2) \ 3 + i - plain) * 28, 150, 20)
+            box.SetBounds(lbl.Left + 155, lbl.Top - 3, If(i < plain, 255, 450), 22)
             box.Name = lbl.Text : box.Tag = "0"
             If box.Controls.Count > 0 Then box.Controls(0).Tag = "0"
             page.Controls.Add(lbl) : page.Controls.Add(box)

@@ -64,7 +64,9 @@ Partial Class FrmNonIndividual
     Friend NotInheritable Class MessageBoxDetails
         Public Shared SaveMsg As Object = "Subscriber details saved."
     End Class
+    ' Run as the form loads: the list double-click's code, which fills the selection lists the save reads.
     Friend Sub OnclickEventCode(ParamArray args() As Object)
+        lstNonInd_DoubleClick()
     End Sub
     Friend Function convertbyte(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
@@ -143,8 +145,8 @@ Partial Class FrmNonIndividual
     End Sub
 
     ''' <summary>
-    ''' Places, on a scrolling page, the subscriber list (double-click one to show it), the list whose
-    ''' double-click fills the selection lists, and the entries: those a subscriber is added from on the left,
+    ''' Places, on a scrolling page, the subscriber list (double-click one to show it) and the entries: those a
+    ''' subscriber is added from on the left,
     ''' those the subscriber chosen is shown in and saved from on the right, each beside a label with its
     ''' name; Add Subscriber, Save, Delete and Close in a bar above.
     ''' </summary>
@@ -156,8 +158,7 @@ Partial Class FrmNonIndividual
         For Each b As Button In {btnAddSubscriber, cmdSave, btnDeleteSubscr, btnClose}
             b.SetBounds(x, 8, 120, 26) : bar.Controls.Add(b) : x += 130
         Next
-        ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : lstNonInd.SetBounds(640, 30, 300, 80)
-        page.Controls.Add(ListView_Sub) : page.Controls.Add(lstNonInd) : page.Controls.Add(New Label With {.Text = "lstNonInd", .Bounds = New Rectangle(640, 10, 300, 18)})
+        ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : page.Controls.Add(ListView_Sub)
         ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one.
         For Each n As String In "Combo_PSC_PoModVot cmbPSC_Title cmbPSC_Country cmbPsc_Desintigs CmbTrans_Desigs_S cmbTrans_DesigTo_Sub cmbTrans_Desig_Three cmbTrans_Title_Three cmbTrans_Country_Three".Split(" "c)
             DirectCast(Entry(n), ComboBox).Items.Add("")

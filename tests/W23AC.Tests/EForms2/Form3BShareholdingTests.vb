@@ -17,7 +17,8 @@ Namespace EForms2
         Public Sub ShareholdingPatternSavesForTheYearUpdatesOnANewSaveAndShowsAgain()
             Dim f = OpenShareholding()
             ' The box sits on the screen (placed with the pattern), where a user types the figure.
-            Assert.Same(f, Member(Of TextBox)(f, "ShareB1Row01Txt").FindForm())
+            AssertPlaced(Member(Of TextBox)(f, "ShareB1Row01Txt"))
+            AssertPlaced(Member(Of Button)(f, "btn_save"))
             Member(Of TextBox)(f, "ShareB1Row01Txt").Text = "1200"
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()

@@ -119,8 +119,6 @@ Namespace EForms2
             Member(Of Button)(f, "cmdSave").PerformClick()
             Pump()
             Assert.Equal(0, Rows("SELECT * FROM Tbl_Subscriber").Rows.Count)
-            ' The selection lists are filled by a double-click on their list.
-            DoubleClick(Member(Of ListView)(f, "lstNonInd"))
             For Each entry In {"TxtBodyCorporateName=Beta Ltd", "TxtFnameNonINC=Asha", "TxtEquitynomshareNonINC=500", "txtRegoffadd1=1 Hill Road", "txtAuthrdPrsnNonINC1=2 Lake View"}
                 Dim box = Field(Of TextBox)(f, entry.Split("="c)(0))
                 AssertPlaced(box)
