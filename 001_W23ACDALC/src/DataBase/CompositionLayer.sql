@@ -5543,3 +5543,6 @@ INSERT INTO [MasterDetail_MGT14] ([ElementName], [Children], [DataType], [Master
   ('DataInput18', '2', '1', 'tblForm23', 'DataInput18', '1', 11),
   ('FormMGT14', '1', NULL, NULL, NULL, NULL, 12),
   ('iXBRL', '1', NULL, NULL, NULL, NULL, 13);
+-- h49
+-- Certificate of no INC (FormNoINC): its Fill helpers find a saved answer by its tag in a TAG column.
+ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) VIRTUAL;

@@ -57,13 +57,32 @@ Namespace EForms2
         End Sub
 
         <Fact>
-        Public Sub CertificateOfNoIncSavesForTheCompanyWorkedOn()
+        Public Sub CertificateOfNoIncSavesItsEntriesAndShowsThemWhenReopened()
             Dim f As New FormNoINC
             f.SendOption()
             Open(f)
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()
-            Assert.Single(m_Closed)
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Data saved successfully."))
+            Dim count = Rows("SELECT * FROM Tbl_27INC").Rows.Count
+            Assert.True(count > 90)
+            Dim memo = Field(Of TextBox)(f, "Txt_memo"), stamp = Member(Of RadioButton)(f, "rub_stampN")
+            AssertPlaced(memo) : AssertPlaced(stamp) : AssertPlaced(Member(Of Button)(f, "btn_save"))
+            memo.Text = "Memo 12"
+            stamp.Checked = True
+            Field(Of CheckBox)(f, "chkOther").Checked = True
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            ' Saved again, the entries update their rows.
+            Assert.Equal(count, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
+            Assert.Equal("Memo 12|2|1", String.Join("|", {"Txt_memo", "rub_stampY", "chkOther"}.Select(Function(t) CStr(Rows("SELECT DataInput FROM Tbl_27INC WHERE TagValue = '" & t & "'").Rows(0)(0)))))
+            f.Close()
+            Dim g As New FormNoINC
+            g.SendOption()
+            Open(g)
+            Assert.Equal("Memo 12", Field(Of TextBox)(g, "Txt_memo").Text)
+            Assert.True(Member(Of RadioButton)(g, "rub_stampN").Checked)
+            Assert.True(Field(Of CheckBox)(g, "chkOther").Checked)
         End Sub
         <Fact>
         Public Sub CapitalStructureAsksForTheCapitalThenSavesItsCellsForTheYearAndShowsThemAgain()
@@ -92,20 +111,52 @@ Namespace EForms2
             Assert.Equal("1000", Member(Of TextBox)(g, "TextCapitalSdm").Text)
         End Sub
         <Fact>
-        Public Sub NonIndividualAddSubscriberSavesItAndSaveGivesItsChecks()
+        Public Sub NonIndividualSubscriberIsAddedShownWhenChosenAndUpdated()
             Dim f As New FrmNonIndividual
             f.Sendoption()
             Open(f)
-            Member(Of TextBox)(f, "TxtBodyCorporateName").Text = "Beta Ltd"
+            ' Saved with none chosen, nothing is written.
+            Member(Of Button)(f, "cmdSave").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM Tbl_Subscriber").Rows.Count)
+            For Each entry In {"TxtBodyCorporateName=Beta Ltd", "TxtFnameNonINC=Asha", "TxtEquitynomshareNonINC=500", "txtRegoffadd1=1 Hill Road", "txtAuthrdPrsnNonINC1=2 Lake View"}
+                Dim box = Field(Of TextBox)(f, entry.Split("="c)(0))
+                AssertPlaced(box)
+                box.Text = entry.Split("="c)(1)
+            Next
+            Field(Of ComboBox)(f, "cmbRegState").SelectedIndex = 2
+            AssertPlaced(Member(Of Button)(f, "btnAddSubscriber"))
             Member(Of Button)(f, "btnAddSubscriber").PerformClick()
             Pump()
-            Assert.Equal("Beta Ltd", CStr(Rows("SELECT bodycorporate FROM Tbl_Subscriber").Rows(0)(0)))
-            Dim listed = Member(Of ListView)(f, "ListView_Sub").Items
-            Assert.Equal("Beta Ltd", listed(0).Text)
-            Assert.Equal("1", listed(0).SubItems(3).Text)
-            Member(Of Button)(f, "btnSave").PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Subscriber successfully registered!"))
+            Assert.Equal("", Field(Of TextBox)(f, "TxtBodyCorporateName").Text)
+            Assert.Equal("Beta Ltd|Asha|500", String.Join("|", Rows("SELECT bodycorporate, PromiterFirstName, EquitySubShare FROM Tbl_Subscriber").Rows(0).ItemArray))
+            f.Close()
+
+            ' Reopened, the subscriber chosen in the list is shown; a change saved updates it.
+            Dim g As New FrmNonIndividual
+            g.Sendoption()
+            Open(g)
+            Dim list = Member(Of ListView)(g, "ListView_Sub")
+            Assert.Equal("Beta Ltd", list.Items(0).Text)
+            list.Items(0).Selected = True
+            DoubleClick(list)
+            Assert.Equal("Beta Ltd|Asha|500|1 Hill Road|2 Lake View|3", String.Join("|", {"txtBodyCorporate", "txtFirstName", "txtEquitySubShare", "txtRegistAddLine1", "txtAuthPrsnLine1"}.Select(Function(n) Field(Of Control)(g, n).Text)) & "|" & CStr(Rows("SELECT StateId FROM Tbl_Address WHERE Line1 = '1 Hill Road'").Rows(0)(0)))
+            Field(Of TextBox)(g, "txtFirstName").Text = "Usha"
+            Field(Of TextBox)(g, "txtAuthPrsnLine1").Text = "9 Lake View"
+            Member(Of Button)(g, "cmdSave").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Subscriber details saved."))
+            Assert.Equal("Usha", CStr(Rows("SELECT PromiterFirstName FROM Tbl_Subscriber").Rows.Cast(Of DataRow).Single()(0)))
+            Assert.Equal(1, Rows("SELECT * FROM Tbl_Address WHERE Line1 = '9 Lake View'").Rows.Count)
+            Member(Of Button)(g, "btnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
+        End Sub
+
+        Private Shared Sub DoubleClick(ByVal c As Control)
+            c.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Pump()
         End Sub
     End Class
 End Namespace
