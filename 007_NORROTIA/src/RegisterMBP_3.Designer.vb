@@ -153,10 +153,7 @@ Partial Class RegisterMBP_3
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.grd__reg_FormCHG4.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.grd__reg_FormCHG4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.grd__reg_FormCHG4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.CmbAuditorName, Me.Column11, Me.Column5, Me.Column6, Me.Column7, Me.Column18, Me.btn_DetallsAuditors, Me.Column15, Me.Column4, Me.Column3, Me.Column8, Me.Column9, Me.Column10, Me.Column12, Me.Column13, Me.Column14, Me.Column16, Me.Column17})
-        ' Cells 20 (the remark, kept in its Tag) and 21 (the button that shows it), which the code reads.
-        Me.grd__reg_FormCHG4.Columns.Add(New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "Column20", .Visible = False})
-        Me.grd__reg_FormCHG4.Columns.Add(New System.Windows.Forms.DataGridViewButtonColumn With {.Name = "Column21", .HeaderText = "Remarks"})
+        Me.grd__reg_FormCHG4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "Column19", .Visible = False}, Me.Column11, Me.Column5, Me.CmbAuditorName, Me.Column6, Me.Column7, Me.Column18, Me.btn_DetallsAuditors, Me.Column15, Me.Column4, Me.Column3, Me.Column8, Me.Column9, Me.Column10, Me.Column12, Me.Column13, Me.Column14, Me.Column16, New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "Column20", .Visible = False}, Me.Column17})
         Me.grd__reg_FormCHG4.DataColumns = Nothing
         Me.grd__reg_FormCHG4.DataColumnsTable = Nothing
         Me.grd__reg_FormCHG4.DataConnection = Nothing
@@ -487,7 +484,7 @@ Partial Class RegisterMBP_3
         Me.btn_ExcelView.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_ExcelView.Image = Global.NORROTIA.My.Resources.Resources.xls1
         Me.btn_ExcelView.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_ExcelView.Location = New System.Drawing.Point(922, 2)
+        Me.btn_ExcelView.Location = New System.Drawing.Point(922, 100)
         Me.btn_ExcelView.Name = "btn_ExcelView"
         Me.btn_ExcelView.Size = New System.Drawing.Size(74, 33)
         Me.btn_ExcelView.TabIndex = 5
@@ -500,7 +497,7 @@ Partial Class RegisterMBP_3
         Me.btn_save.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_save.Location = New System.Drawing.Point(679, 4)
+        Me.btn_save.Location = New System.Drawing.Point(679, 100)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(228, 33)
         Me.btn_save.TabIndex = 3
@@ -513,7 +510,7 @@ Partial Class RegisterMBP_3
         Me.btn_Close.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(1006, 2)
+        Me.btn_Close.Location = New System.Drawing.Point(522, 100)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(146, 33)
         Me.btn_Close.TabIndex = 4

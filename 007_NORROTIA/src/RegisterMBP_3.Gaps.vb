@@ -8,21 +8,22 @@ Partial Class RegisterMBP_3
                 Return gCompanyID
             End Get
         End Property
-        Public Shared ThseveDta_is_compl As Object
-        Public Shared TblTxt As Object
+        Public Shared ThseveDta_is_compl As Object = "The data is saved."
+        Public Shared TblTxt As Object = "MBP-3"
         ' The short date pattern, which CDate reads back.
         Public Shared FormatDate As String = "d"
-        Public Shared smallRemid As Object
-        Public Shared addRemid As Object
-        Public Shared delTExt As Object
-        Public Shared addNotesText As Object
+        ' The captions of the note buttons: a note is held, or none yet (as Form_MBP's buttons say).
+        Public Shared smallRemid As Object = "متوفر"
+        Public Shared addRemid As Object = "إضافة"
+        Public Shared delTExt As Object = "إضافة"
+        Public Shared addNotesText As Object = "إضافة"
         Public Shared MsganyRecordisdeleted As Object
         Public Shared AkhtaEmsh As Object
         Public Shared Do_Add_lineUp As Object
         Public Shared Do_Add_lineDown As Object
-        Public Shared TyprInvalidColumnFomart As Object
-        Public Shared MustDateto As Object
-        Public Shared diposal_DateError As Object
+        Public Shared TyprInvalidColumnFomart As Object = "Please type a date."
+        Public Shared MustDateto As Object = "The date of investment cannot be earlier than the date of the resolution: "
+        Public Shared diposal_DateError As Object = "The date of disposal cannot be earlier than the date of investment: "
         Public Shared wrongDatecolum As Object
     End Class
     Friend NotInheritable Class ClsUtility
@@ -45,8 +46,9 @@ Partial Class RegisterMBP_3
         Public Shared Function SetMdiParent(ParamArray args() As Object) As Object
             Return Nothing
         End Function
+        ''' <summary>True when the text reads as a date.</summary>
         Public Shared Function CheckDateFomart(ParamArray args() As Object) As Object
-            Return Nothing
+            Return IsDate(args(0))
         End Function
     End Class
     Friend NotInheritable Class ClsValidation

@@ -112,14 +112,14 @@ Public Class RegisterMBP_3
     ''' <summary>
     ''' Copies each grid row into Data_MBP_3 and calls AddFrom_MBP_3 once per row; nothing is
     ''' written until butSave calls _RegisterMBP_2.Insert. Blank date cells become 0, which
-    ''' CreateTreeData later shows as an empty cell, and cells 6, 8 and 20 are read from Tag rather
+    ''' CreateTreeData later shows as an empty cell, and cells 5, 8 and 20 are read from Tag rather
     ''' than Value.
     ''' </summary>
     Private Sub Insert()
         Dim i As Integer
         For i = 0 To Me.grd__reg_FormCHG4.RowCount - 1
             If Me.grd__reg_FormCHG4.Rows(i).IsNewRow Then Continue For
-            ' Cell 0 holds whatever RowsAdded or CreateTreeData last wrote there.
+            ' Cell 0 holds the id CreateTreeData wrote there, none in a row the user added.
             _RegisterMBP_2.Data_MBP_3.Id = CLng(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(0).Value, "Integer"))
 
             ' Text dates are parsed with CDate, so the text must be in a form CDate accepts under
@@ -136,7 +136,7 @@ Public Class RegisterMBP_3
                 _RegisterMBP_2.Data_MBP_3.DateInvestment = 0
             End If
             _RegisterMBP_2.Data_MBP_3.NamePerson = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(5).Value, "String"))
-            _RegisterMBP_2.Data_MBP_3.Address = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(6).Tag, "String"))
+            _RegisterMBP_2.Data_MBP_3.Address = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(5).Tag, "String"))
             _RegisterMBP_2.Data_MBP_3.EmailId = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(7).Value, "String"))
             _RegisterMBP_2.Data_MBP_3.PurposeInvestment = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(8).Tag, "String"))
             _RegisterMBP_2.Data_MBP_3.NameCompany = CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(9).Value, "String"))
@@ -198,7 +198,7 @@ Public Class RegisterMBP_3
     End Sub
     ''' <summary>
     ''' Clears the grid and adds one row per data row. Each stored date greater than 0 is decoded
-    ''' and formatted, while 0 or less leaves an empty string. The texts for cells 6, 8 and 20 go
+    ''' and formatted, while 0 or less leaves an empty string. The texts for cells 5, 8 and 20 go
     ''' into Tags. When the dataset or its table is missing, the grid stays empty but Addimge still
     ''' runs.
     ''' </summary>
@@ -213,8 +213,7 @@ Public Class RegisterMBP_3
             If Not _dt_RegisterMBP_2.Tables("RegisterMBP_3") Is Nothing Then
                 For Each myDataRow In _dt_RegisterMBP_2.Tables("RegisterMBP_3").Rows
 
-                    ' Rows.Add raises RowsAdded, which renumbers cell 0 of every row, so cell 0 is
-                    ' written right after the add.
+                    ' Rows.Add raises RowsAdded, which renumbers cell 1 of every row; the id goes in cell 0.
                     Me.grd__reg_FormCHG4.Rows.Add()
                     Me.grd__reg_FormCHG4.Rows(index).Cells(0).Value = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.CodeSector), "Integer")
                     ' For example, a stored DateResoulation of 0 gives an empty cell 3, while a
@@ -235,7 +234,7 @@ Public Class RegisterMBP_3
                     ' Values passed to CheckNull are read by name through W23ACS.FldMBP_3_Columns,
                     ' so the table's columns must carry those names.
                     Me.grd__reg_FormCHG4.Rows(index).Cells(5).Value = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.NamePerson), "String")
-                    Me.grd__reg_FormCHG4.Rows(index).Cells(6).Tag = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.Address), "String")
+                    Me.grd__reg_FormCHG4.Rows(index).Cells(5).Tag = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.Address), "String")
                     Me.grd__reg_FormCHG4.Rows(index).Cells(7).Value = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.EmailId), "String")
                     Me.grd__reg_FormCHG4.Rows(index).Cells(8).Tag = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.PurposeInvestment), "String")
                     Me.grd__reg_FormCHG4.Rows(index).Cells(9).Value = ClsUtility.CheckNull(myDataRow(W23ACS.FldMBP_3_Columns.NameCompany), "String")
@@ -264,7 +263,7 @@ Public Class RegisterMBP_3
     End Sub
     ''' <summary>
     ''' Sets the indicator cell for each of the three note pairs, where the note Tag sits in cells
-    ''' 5, 8 and 20 and the indicator in cells 6, 9 and 21. A note that is not blank shows
+    ''' 5, 8 and 20 and the indicator in cells 6, 8 and 21. A note that is not blank shows
     ''' ClsMain.smallRemid with the trimmed note as tooltip; a blank note shows the placeholder
     ''' (addRemid, delTExt or addNotesText) and clears the tooltip. It must run after the Tags are
     ''' filled.
@@ -280,11 +279,11 @@ Public Class RegisterMBP_3
                 myDatagrdRow.Cells(6).Value = ClsMain.addRemid
             End If
             If ClsUtility.CheckNull(myDatagrdRow.Cells(8).Tag, "String").ToString.Trim.Length > 0 Then
-                myDatagrdRow.Cells(9).Value = ClsMain.smallRemid
-                myDatagrdRow.Cells(9).ToolTipText = ClsUtility.CheckNull(myDatagrdRow.Cells(8).Tag, "String").ToString.Trim
+                myDatagrdRow.Cells(8).Value = ClsMain.smallRemid
+                myDatagrdRow.Cells(8).ToolTipText = ClsUtility.CheckNull(myDatagrdRow.Cells(8).Tag, "String").ToString.Trim
             Else
-                myDatagrdRow.Cells(9).ToolTipText = ""
-                myDatagrdRow.Cells(9).Value = ClsMain.delTExt
+                myDatagrdRow.Cells(8).ToolTipText = ""
+                myDatagrdRow.Cells(8).Value = ClsMain.delTExt
             End If
             If ClsUtility.CheckNull(myDatagrdRow.Cells(20).Tag, "String").ToString.Trim.Length > 0 Then
                 myDatagrdRow.Cells(21).Value = ClsMain.smallRemid
@@ -315,7 +314,7 @@ Public Class RegisterMBP_3
     End Sub
     ''' <summary>
     ''' dvCount is recorded before the bounds check, so a header click stores -1. Clicks on columns
-    ''' 6, 9 and 21 open Frm_Remark seeded with the note from the Tag of cell 5, 8 or 20. After the
+    ''' 6, 8 and 21 open Frm_Remark seeded with the note from the Tag of cell 5, 8 or 20. After the
     ''' dialog, _TextRemark replaces that Tag and the indicator is updated in the same way as in
     ''' Addimge.
     ''' </summary>
@@ -342,7 +341,7 @@ Public Class RegisterMBP_3
                 End If
                 Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(5).Tag = myFrm_Remark._TextRemark
             End If
-            If e.RowIndex >= 0 And e.ColumnIndex = 9 Then
+            If e.RowIndex >= 0 And e.ColumnIndex = 8 Then
                 myFrm_Remark.SendOption(CStr(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).Tag))
                 Dim myResult As DialogResult = myFrm_Remark.ShowDialog()
                 If ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim.Length > 0 Then
@@ -374,15 +373,14 @@ Public Class RegisterMBP_3
 
     End Sub
     ''' <summary>
-    ''' Renumbers cell 0 of every row from 0 whenever any row is added, so a value written to cell 0
-    ''' before a later add is replaced. For example, inserting one row at index 1 of three rows
-    ''' leaves cell 0 reading 0, 1, 2, 3.
+    ''' Renumbers cell 1 (the serial number) of every row from 0 whenever any row is added. For
+    ''' example, inserting one row at index 1 of three rows leaves cell 1 reading 0, 1, 2, 3.
     ''' </summary>
     Private Sub DataGridView1_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles grd__reg_FormCHG4.RowsAdded
         Dim i As Integer = 0
         Dim myObjGruoup As DataGridViewRow
         For Each myObjGruoup In Me.grd__reg_FormCHG4.Rows
-            myObjGruoup.Cells(0).Value = i
+            myObjGruoup.Cells(1).Value = i
             i = i + 1
         Next
     End Sub
@@ -470,13 +468,13 @@ Public Class RegisterMBP_3
         End Try
     End Sub
     ''' <summary>
-    ''' Only for columns 5, 7, 9, 11, 13, 17 and 19 it lets through digits, Backspace, '.' and
+    ''' Only for the number columns 11, 13, 14, 15, 17, 18 and 19 it lets through digits, Backspace, '.' and
     ''' ChrW(Keys.Delete); other keys are marked Handled and dropped. For example, typing 'a' in
     ''' column 11 is ignored, while typing it in column 12 is accepted.
     ''' </summary>
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 5 Or Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 7 Or _
-           Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 9 Or Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 11 Or _
+        If Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 14 Or Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 15 Or _
+           Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 18 Or Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 11 Or _
            Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 13 Or Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 17 Or _
            Me.grd__reg_FormCHG4.CurrentCell.ColumnIndex = 19 Then
             If IsNumeric(e.KeyChar.ToString) = True Or e.KeyChar = ChrW(Keys.Back) Or e.KeyChar = "." = True Or e.KeyChar = ChrW(Keys.Delete) = True Then
@@ -506,7 +504,7 @@ Public Class RegisterMBP_3
         MyAddRow = Nothing
     End Sub
     ''' <summary>
-    ''' After confirmation, reads the record id from cell 1 of the dvCount row, and only an id
+    ''' After confirmation, reads the record id from cell 0 of the dvCount row, and only an id
     ''' greater than 0 reaches DeleteRec. On success the grid reloads; on failure ClsMain.AkhtaEmsh
     ''' is shown. Any exception inside the Try, including one from dvCount being -1, is dropped
     ''' without a message.
@@ -514,7 +512,7 @@ Public Class RegisterMBP_3
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteRowToolStripMenuItem.Click
         If MessageBox.Show("Do you want to delete the selected record?", ClsMain.TblTxt, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
-                Dim myId As Integer = CInt(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(dvCount).Cells(1).Value, "Double"))
+                Dim myId As Integer = CInt(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(dvCount).Cells(0).Value, "Double"))
 
                 If myId > 0 Then
                     R2 = New frm_wait
@@ -598,38 +596,38 @@ Public Class RegisterMBP_3
                     End If
                 End If
             End If
-            ' When cell 5 is not blank, cells 6 and 7 are parsed as dates and a warning is shown
-            ' if 6 is later than 7; otherwise red backgrounds in this group are reset to white.
-            If e.ColumnIndex = 6 Or e.ColumnIndex = 8 Then
-                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(5).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(5).Value, "String").Trim.Length > 0 Then
-                    Dim myDate_from As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(6).Value)
-                    Dim time_to As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(7).Value)
+            ' When cells 3 and 4 are not blank, they are parsed as dates and a warning is shown
+            ' if 3 is later than 4; otherwise red backgrounds in this group are reset to white.
+            If e.ColumnIndex = 3 Or e.ColumnIndex = 4 Then
+                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value, "String").Trim.Length > 0 Then
+                    Dim myDate_from As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Value)
+                    Dim time_to As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value)
                     If (myDate_from.Date > time_to.Date) Then
-                        MessageBox.Show(CStr(ClsMain.MustDateto & ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).Value, "String").Trim), ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show(CStr(ClsMain.MustDateto & ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value, "String").Trim), ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Else
-                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).Style.BackColor = Color.Red Then
-                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(9).Style.BackColor = Color.White
+                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Style.BackColor = Color.Red Then
+                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Style.BackColor = Color.White
                         End If
-                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(10).Style.BackColor = Color.Red Then
-                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(10).Style.BackColor = Color.White
+                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.Red Then
+                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.White
                         End If
                     End If
                 End If
             End If
-            ' Same pairing for the disposal group: cells 18 and 19 are compared when cell 17 is
-            ' not blank, and red backgrounds are reset when the order is valid.
-            If e.ColumnIndex = 18 Or e.ColumnIndex = 20 Then
-                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(17).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(17).Value, "String").Trim.Length > 0 Then
-                    Dim myDate_from As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(18).Value)
-                    Dim time_to As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(19).Value)
+            ' Same pairing for the disposal group: cells 4 and 16 are compared when both are not
+            ' blank, and red backgrounds are reset when the order is valid.
+            If e.ColumnIndex = 4 Or e.ColumnIndex = 16 Then
+                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value, "String").Trim.Length > 0 Then
+                    Dim myDate_from As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value)
+                    Dim time_to As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value)
                     If (myDate_from.Date > time_to.Date) Then
                         Dim myResult As DialogResult = MessageBox.Show(CStr(ClsMain.diposal_DateError & ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value, "String").Trim), ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
-                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(20).Style.BackColor = Color.Red Then
-                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(21).Style.BackColor = Color.White
+                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.Red Then
+                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.White
                         End If
-                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(22).Style.BackColor = Color.Red Then
-                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(22).Style.BackColor = Color.White
+                        If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Style.BackColor = Color.Red Then
+                            Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Style.BackColor = Color.White
                         End If
                     End If
                 End If
@@ -648,35 +646,35 @@ Public Class RegisterMBP_3
         End If
     End Sub
     ''' <summary>
-    ''' Scans every row for two date pairs, cells 6/7 and cells 10/11, and skips a pair when either
-    ''' cell is blank. At the first pair whose first date is later than its second, both cells turn
-    ''' red and False is returned, which stops the save. For example, a row with cell 6 on day 10
-    ''' and cell 7 on day 5 blocks the save.
+    ''' Scans every row for two date pairs, cells 3/4 (resolution, investment) and cells 4/16
+    ''' (investment, disposal), and skips a pair when either cell is blank. At the first pair whose
+    ''' first date is later than its second, both cells turn red and False is returned, which stops
+    ''' the save. For example, a row with cell 3 on day 10 and cell 4 on day 5 blocks the save.
     ''' </summary>
     Private Function CheckReference() As Boolean
         Dim first As Date
         Dim last As Date
         CheckReference = True
         For i = 0 To Me.grd__reg_FormCHG4.RowCount - 1
-            If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(6).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(7).Value, "String").Trim.Length > 0 Then
-                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(6).Value, "String").Trim.Length > 0 Then
-                    first = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(6).Value)
-                    last = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(7).Value)
+            If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(3).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(4).Value, "String").Trim.Length > 0 Then
+                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(3).Value, "String").Trim.Length > 0 Then
+                    first = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(3).Value)
+                    last = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(4).Value)
                     If first > last Then
-                        Me.grd__reg_FormCHG4.Rows(i).Cells(6).Style.BackColor = Color.Red
-                        Me.grd__reg_FormCHG4.Rows(i).Cells(7).Style.BackColor = Color.Red
+                        Me.grd__reg_FormCHG4.Rows(i).Cells(3).Style.BackColor = Color.Red
+                        Me.grd__reg_FormCHG4.Rows(i).Cells(4).Style.BackColor = Color.Red
                         CheckReference = False
                         Exit Function
                     End If
                 End If
             End If
-            If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(10).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(11).Value, "String").Trim.Length > 0 Then
-                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(10).Value, "String").Trim.Length > 0 Then
-                    first = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(10).Value)
-                    last = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(11).Value)
+            If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(4).Value, "String").Trim.Length > 0 And ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(16).Value, "String").Trim.Length > 0 Then
+                If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(i).Cells(4).Value, "String").Trim.Length > 0 Then
+                    first = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(4).Value)
+                    last = CDate(Me.grd__reg_FormCHG4.Rows(i).Cells(16).Value)
                     If first > last Then
-                        Me.grd__reg_FormCHG4.Rows(i).Cells(10).Style.BackColor = Color.Red
-                        Me.grd__reg_FormCHG4.Rows(i).Cells(11).Style.BackColor = Color.Red
+                        Me.grd__reg_FormCHG4.Rows(i).Cells(4).Style.BackColor = Color.Red
+                        Me.grd__reg_FormCHG4.Rows(i).Cells(16).Style.BackColor = Color.Red
                         CheckReference = False
                         Exit Function
                     End If

@@ -946,6 +946,8 @@ Partial Class RegisterMBP_4
         Me.DataGridMBP_4ii.Size = New System.Drawing.Size(560, 200)
         Me.DgvDirconcerned.BringToFront()
         Me.DataGridMBP_4ii.BringToFront()
+        ' Save under the grids it saves (the tab control covered it).
+        Me.btnSave.Location = New System.Drawing.Point(720, 665)
         Me.DgProducts = New System.Windows.Forms.DataGridView()
         Me.Controls.Add(Me.DgProducts)
         Me.Label3 = New System.Windows.Forms.Label()
@@ -966,11 +968,12 @@ Partial Class RegisterMBP_4
         Me.Controls.Add(Me.btn_OK)
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label4)
-        Me.dtp_Dated = New System.Windows.Forms.DateTimePicker()
+        ' The period's pickers start unticked, so Getdata lists every row until a period is ticked.
+        Me.dtp_Dated = New System.Windows.Forms.DateTimePicker() With {.ShowCheckBox = True, .Checked = False}
         Me.Controls.Add(Me.dtp_Dated)
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label7)
-        Me.dtp_from = New System.Windows.Forms.DateTimePicker()
+        Me.dtp_from = New System.Windows.Forms.DateTimePicker() With {.ShowCheckBox = True, .Checked = False}
         Me.Controls.Add(Me.dtp_from)
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Controls.Add(Me.Label8)

@@ -49,7 +49,8 @@ Partial Class RegisterMBP_4
         dtw = Ds
         LoadData4b()
     End Sub
-    Friend P_Objsystem As Object
+    ' The caption of the register's messages.
+    Friend P_Objsystem As Object = "MBP-4"
     Friend strSign1 As Object
     Friend strhSign As Object
     Friend strSign2 As Object
@@ -79,8 +80,10 @@ Partial Class RegisterMBP_4
         UpdatedReason4b()
         UpdatedReasonMBP4ii()
     End Sub
-    Friend Function GetXMLLanguageDescription(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ''' <summary>The text of a message key (S*004: the save succeeded); another key is shown as it is.</summary>
+    Friend Function GetXMLLanguageDescription(ByVal key As String) As String
+        If key = "S*004" Then Return "The data is saved."
+        Return key
     End Function
     ''' <summary>After the contracts, the second grid of the register is listed.</summary>
     Friend Sub LoadData4c()

@@ -43,6 +43,7 @@ Namespace Registers
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For
                 If Not UnderTest.Contains(f) AndAlso Not f.IsMdiContainer AndAlso f.MdiParent Is Nothing AndAlso Not TypeOf f Is frm_wait Then
+                    If Answers.ContainsKey(f.GetType()) Then Answers(f.GetType())(f) : Continue For
                     If m_Seen.Add(f) Then Messages.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
@@ -73,6 +74,44 @@ Namespace Registers
         Protected Function Rows(ByVal sql As String) As DataTable
             Dim q As New Dictionary(Of String, String) From {{"t", sql}}
             Return New BaseDALC(1).GetData(q, BrasatiaException.BrasatiaException.getNewObject()).Tables("t")
+        End Function
+
+        ''' <summary>Dialogs a test answers as the user does, by their type; other dialogs are closed.</summary>
+        Protected ReadOnly Answers As New Dictionary(Of Type, Action(Of Form))
+
+        ''' <summary>Clicks a register's menu item in the main window, as the user does; gives the screen it opens.</summary>
+        Protected Function Launch(Of T As Form)(ByVal item As String) As T
+            ' The main window as maximised on a 1280x1024 screen.
+            If gg_MdiMain Is Nothing Then gg_MdiMain = New MdiMain : UnderTest.Add(gg_MdiMain) : gg_MdiMain.Show() : gg_MdiMain.Bounds = New Drawing.Rectangle(0, 0, 1280, 1024)
+            Member(Of ToolStripMenuItem)(gg_MdiMain, item).PerformClick()
+            For i = 1 To 10
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Dim frm = gg_MdiMain.MdiChildren.OfType(Of T)().Last()
+            UnderTest.Add(frm)
+            Return frm
+        End Function
+
+        ''' <summary>Types into a grid cell through its editing box, as the user does.</summary>
+        Protected Shared Sub TypeIn(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+            grid.CurrentCell = grid.Rows(row).Cells(col)
+            grid.BeginEdit(True)
+            If TypeOf grid.EditingControl Is DateTimePicker Then DirectCast(grid.EditingControl, DateTimePicker).Value = CDate(text) Else grid.EditingControl.Text = text
+            grid.EndEdit()
+        End Sub
+
+        ''' <summary>Clicks a grid cell (a button cell opens its dialog).</summary>
+        Protected Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
+            grid.CurrentCell = grid.Rows(row).Cells(col)
+            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellMouseEventArgs(col, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        End Sub
+
+        ''' <summary>True when the control shows inside its container with a size, and no sibling in front of it covers it.</summary>
+        Protected Shared Function Reachable(ByVal c As Control) As Boolean
+            Dim p = c.Parent
+            Return c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0 AndAlso p.ClientRectangle.Contains(c.Bounds) AndAlso
+                Not p.Controls.Cast(Of Control)().Any(Function(s) s.Visible AndAlso p.Controls.GetChildIndex(s) < p.Controls.GetChildIndex(c) AndAlso s.Bounds.IntersectsWith(c.Bounds))
         End Function
 
         Protected Shared Sub Pump()

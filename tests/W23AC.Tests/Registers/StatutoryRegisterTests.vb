@@ -126,58 +126,35 @@ Namespace Registers
             Assert.Equal(expected, read())
         End Sub
         <Fact>
-        Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
-            Dim frm = Open(New RegisterMBP_4)
-            frm.sendoption(0, 0)
-            frm.Show()
-            For i = 1 To 10
-                Pump()
-                Threading.Thread.Sleep(30)
-            Next
-            ' The period listed: dtp_Dated starts it, dtp_from ends it.
-            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
-            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
+        Public Sub ContractsRegisterSavesBothGridsAndListsThemOnReopen()
+            ' MBP-4 from its menu item, which gives no period: every saved row is listed.
+            Dim frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "DgvDirconcerned")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(3).Value = "Nova Traders"
-            row.Cells(8).Value = New Date(2026, 9, 15)
-            row.Cells(15).Value = 120000
-            Member(Of Button)(frm, "btnSave").PerformClick()
+            TypeIn(grid, 0, 3, "Nova Traders")
+            TypeIn(grid, 0, 8, New Date(2026, 9, 15).ToString("d"))
+            TypeIn(grid, 0, 15, "120000")
+            Dim grid2 = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            TypeIn(grid2, 0, 1, "Orion Ltd")
+            TypeIn(grid2, 0, 2, "K Iyer")
+            TypeIn(grid2, 0, 4, New Date(2026, 6, 1).ToString("d"))
+            Dim save = Member(Of Button)(frm, "btnSave")
+            Assert.True(Reachable(save))
+            save.PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_4")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal(20260915L, CLng(saved.Rows(0)("Date_ofmeeting")))
-            ' Listed again with its stored id and meeting date; a second save updates, not adds.
-            Assert.True(CLng(grid.Rows(0).Cells(0).Value) > 0)
-            Assert.Equal("Nova Traders", CStr(grid.Rows(0).Cells(3).Value))
-            Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
-            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Equal({"Nova Traders", "20260915"}, {CStr(saved.Rows(0)("Party_Name")), CStr(saved.Rows(0)("Date_ofmeeting"))})
+            Assert.Equal(20260601L, CLng(Rows("SELECT * FROM tbl_RegisterMBP_42").Rows.Cast(Of DataRow).Single()("dateofInterst")))
+            ' A second save updates, not adds.
+            save.PerformClick()
             Pump()
             Assert.Equal(1, Rows("SELECT * FROM tbl_RegisterMBP_4").Rows.Count)
-        End Sub
-        <Fact>
-        Public Sub ContractsRegistersSecondGridSavesItsRowsAndListsThemAgain()
-            Dim frm = Open(New RegisterMBP_4)
-            frm.sendoption(0, 0)
-            frm.Show()
-            For i = 1 To 10
-                Pump()
-                Threading.Thread.Sleep(30)
-            Next
-            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
-            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
-            Dim grid = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "Orion Ltd"
-            row.Cells(2).Value = "K Iyer"
-            row.Cells(4).Value = New Date(2026, 6, 1)
-            Member(Of Button)(frm, "btnSave").PerformClick()
-            Pump()
-            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_42")
-            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal(20260601L, CLng(saved.Rows(0)("dateofInterst")))
-            Assert.Equal({"Orion Ltd", "K Iyer"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
-            Assert.Equal(New Date(2026, 6, 1), CDate(grid.Rows(0).Cells(4).Value))
+            frm.Close()
+            frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
+            grid = Member(Of DataGridView)(frm, "DgvDirconcerned")
+            grid2 = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            Assert.Equal({"Nova Traders", "Orion Ltd"}, {CStr(grid.Rows(0).Cells(3).Value), CStr(grid2.Rows(0).Cells(1).Value)})
+            Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
         End Sub
         <Fact>
         Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
@@ -225,22 +202,40 @@ Namespace Registers
             Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
         <Fact>
-        Public Sub InvestmentsRegisterSavesARowWithACalendarDateAndListsIt()
-            Dim frm = Open(New RegisterMBP_3)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
+            ' MBP-3 from its menu item; the register is empty, so no period is asked for.
+            Dim frm = Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "1"
-            row.Cells(2).Value = "Beta Ltd"
-            row.Cells(3).Value = New Date(2026, 10, 1)
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            TypeIn(grid, 0, 4, New Date(2026, 5, 1).ToString("d"))
+            TypeIn(grid, 0, 5, "K Rao")
+            TypeIn(grid, 0, 7, "k@rao.in")
+            ' The address is the note its button opens.
+            Answers(GetType(Frm_Remark)) = Sub(f)
+                                               Field(Of TextBox)(f, "txt_FootNote").Text = "12 MG Road"
+                                               Field(Of Button)(f, "btn_Save").PerformClick()
+                                           End Sub
+            ClickCell(grid, 0, 6)
+            TypeIn(grid, 1, 5, "S Iyer")
+            TypeIn(grid, 1, 10, "Equity")
+            TypeIn(grid, 1, 11, "500")
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            save.PerformClick()
             Pump()
-            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_3")
-            Assert.Equal(1, saved.Rows.Count)
-            Assert.Equal(20261001L, CLng(saved.Rows(0)("DateResoulation")))
-            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            Dim saved = Rows("SELECT NamePerson, Address, EmailId, DateInvestment, ClassSecurity, NumberSecurity FROM tbl_RegisterMBP_3 ORDER BY Id")
+            Assert.True(2 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({"K Rao", "12 MG Road", "k@rao.in", "20260501"}, saved.Rows(0).ItemArray.Take(4).Select(Function(v) CStr(v)))
+            Assert.Equal({"S Iyer", "Equity", "500"}, {CStr(saved.Rows(1)(0)), CStr(saved.Rows(1)(4)), CStr(saved.Rows(1)(5))})
+            frm.Close()
+            ' Reopened for the year chosen (the register now holds rows, so the period is asked for).
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            grid = Member(Of DataGridView)(Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem"), "grd__reg_FormCHG4")
+            Assert.Equal({"K Rao", "S Iyer"}, {CStr(grid.Rows(0).Cells(5).Value), CStr(grid.Rows(1).Cells(5).Value)})
+            Assert.Equal("12 MG Road", CStr(grid.Rows(0).Cells(5).Tag))
         End Sub
         <Fact>
         Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
