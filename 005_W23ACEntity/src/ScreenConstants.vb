@@ -13,9 +13,10 @@ Public NotInheritable Class ConstantData
 End Class
 
 Public NotInheritable Class ConstantDefine
-    Public Enum Forms
-        Form_MBP = 1
-    End Enum
+    ''' <summary>The document a register's Details button asks princhg for (its Print branches).</summary>
+    Public NotInheritable Class Forms
+        Public Const Form_MBP As String = "Loan & Advances Minutes"
+    End Class
 End Class
 
 Public NotInheritable Class ConstantsXbrl

@@ -208,8 +208,8 @@ Public Class FormSH_3
         If Not ds Is Nothing Then
             If Not ds.Tables("T") Is Nothing Then
                 For Each r As DataRow In ds.Tables("T").Rows
-                    ' Adding the row raises RowsAdded, which numbers cell 0; the assignment below
-                    ' then replaces that number with the stored key.
+                    ' Adding the row raises RowsAdded, which numbers cell 1; cell 0 takes the stored
+                    ' key.
                     Dim idx As Integer = grd__reg_FormSH2.Rows.Add()
                     grd__reg_FormSH2.Rows(I).Cells(0).Value = NullToValue(r("Piad_id"), "0")
                     grd__reg_FormSH2.Rows(I).Cells(1).Value = NullToValue(r("Houlde_Name"), "")
@@ -272,7 +272,7 @@ Public Class FormSH_3
 
                     I += 1
                 Next
-                grd__reg_FormSH2.Rows(grd__reg_FormSH2.Rows.Count - 1).Cells(0).Value = grd__reg_FormSH2.Rows.Count
+                grd__reg_FormSH2.Rows(grd__reg_FormSH2.Rows.Count - 1).Cells(1).Value = CStr(grd__reg_FormSH2.Rows.Count)
             End If
         End If
         ' Remark captions depend on the Tags just filled, so this call must come after the rows
@@ -413,17 +413,14 @@ Public Class FormSH_3
     End Sub
 
     ''' <summary>
-    ''' Renumbers cell 0 of every row from 1 upward whenever rows are added; for example, inserting
-    ''' below the second of three rows leaves them reading 1, 2, 3, 4. Cell 0 is also the key read
-    ''' by InsertGridData and by the delete item, so any row added after a load replaces the loaded
-    ''' keys with positions.
+    ''' Renumbers cell 1, the read-only entry number saved as the reference entry, of every row from
+    ''' 1 upward whenever rows are added; for example, inserting below the second of three rows
+    ''' leaves them reading 1, 2, 3, 4. Cell 0 keeps each row's key.
     ''' </summary>
-    ' Not joined to RowsAdded: cell 0 holds each row's stored Id (LoadGrid fills it, InsertGridData
-    ' saves by it), so numbering it would turn new rows into updates of other rows.
-    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
+    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles grd__reg_FormSH2.RowsAdded
         Dim I As Integer = 1
         For Each row As DataGridViewRow In grd__reg_FormSH2.Rows
-            row.Cells(0).Value = I
+            row.Cells(1).Value = CStr(I)
             I += 1
         Next
     End Sub

@@ -3,6 +3,11 @@
 ' hides behind names: plain stand-ins holding an empty value (0, "" or False).
 Partial Public Class princhg
     Private Const gstrSaveFilepath As String = ""
-    Private Const gstrclient As String = ""
+    ' The company whose directors sign: the company worked on.
+    Private ReadOnly Property gstrclient As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
     Private fileSign As System.Windows.Forms.DialogResult
 End Class

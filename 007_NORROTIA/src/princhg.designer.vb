@@ -154,7 +154,7 @@ Partial Class princhg
         Me.btnClose.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnClose.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btnClose.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnClose.Location = New System.Drawing.Point(162, 322)
+        Me.btnClose.Location = New System.Drawing.Point(8, 50)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(74, 26)
         Me.btnClose.TabIndex = 69
@@ -164,7 +164,7 @@ Partial Class princhg
         'btn_print
         '
         Me.btn_print.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_print.Location = New System.Drawing.Point(18, 322)
+        Me.btn_print.Location = New System.Drawing.Point(8, 15)
         Me.btn_print.Name = "btn_print"
         Me.btn_print.Size = New System.Drawing.Size(70, 26)
         Me.btn_print.TabIndex = 70
@@ -306,9 +306,7 @@ Partial Class princhg
         Me.GroupBox20.ResumeLayout(False)
         Me.GroupBox20.PerformLayout()
         Me.DTP1 = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP1)
         Me.DTP2 = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DTP2)
         Me.fileSign = New System.Windows.Forms.DialogResult()
         Me.ResumeLayout(False)
         Me.PerformLayout()

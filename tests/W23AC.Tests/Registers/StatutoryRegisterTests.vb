@@ -74,6 +74,20 @@ Namespace Registers
             Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
         End Sub
         <Fact>
+        Public Sub LoansRegisterDetailsOpensThePrintDialogWithItsButtonsInPlace()
+            ' MBP from its menu item; Details opens princhg, which loads the company's directors.
+            Dim frm = Launch(Of Form_MBP)("MBPToolStripMenuItem")
+            Dim details = Member(Of Button)(frm, "Button1")
+            Assert.True(Reachable(details))
+            Dim placed As Boolean
+            Answers(GetType(princhg)) = Sub(f)
+                                            placed = Reachable(Member(Of Button)(f, "btn_print")) AndAlso Reachable(Member(Of Button)(f, "btnClose"))
+                                            Member(Of Button)(f, "btnClose").PerformClick()
+                                        End Sub
+            details.PerformClick()
+            Assert.True(placed, String.Join(" | ", Messages))
+        End Sub
+        <Fact>
         Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
             Dim bll As New W23ACBLL.Form_SH2_BLL
             bll.Data_From_SH2.S_No = 1
@@ -176,30 +190,35 @@ Namespace Registers
             Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
         <Fact>
-        Public Sub SweatEquityRegisterSavesAndListsARowAndStillAsksForTheShareholder()
-            Dim frm = Open(New FormSH_3)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
+            ' SH-3 from its menu item, on an empty register.
+            Dim frm = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(2).Value = "Group A"
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            TypeIn(grid, 0, 2, "Group A")
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            ' The entry number (read-only column 1) is given; the dates are still asked for.
+            Assert.Equal("1", CStr(grid.Rows(0).Cells(1).Value))
+            save.PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM Tbl_SHReg3").Rows.Count)
-            row.Cells(1).Value = "N Das"
-            row.Cells(5).Value = New Date(2026, 8, 1)
-            row.Cells(6).Value = New Date(2026, 8, 15)
-            row.Cells(7).Value = New Date(2026, 9, 1)
-            For Each c In {8, 9, 10, 11, 12, 13, 16, 18, 19, 21}
-                If row.Cells(c).Value Is Nothing Then row.Cells(c).Value = If(c = 16 OrElse c = 18, CObj(New Date(2027, 9, 1)), "1")
+            For Each c In {5, 6, 7}
+                TypeIn(grid, 0, c, New Date(2026, 8, c).ToString("d"))
             Next
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            For Each c In {8, 9, 10, 11, 12, 19, 21}
+                TypeIn(grid, 0, c, "1")
+            Next
+            TypeIn(grid, 0, 16, New Date(2027, 9, 1).ToString("d"))
+            TypeIn(grid, 0, 18, New Date(2027, 9, 1).ToString("d"))
+            save.PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM Tbl_SHReg3")
-            Assert.Equal(1, saved.Rows.Count)
-            Assert.Equal(20260901L, CLng(saved.Rows(0)("Issue_Date")))
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({"1", "Group A", "20260807"}, {CStr(saved.Rows(0)("Refernce_Contract_Entry")), CStr(saved.Rows(0)("Allottee_Name")), CStr(saved.Rows(0)("Issue_Date"))})
+            frm.Close()
+            Answers(GetType(selectdate)) = Sub(f) Member(Of Button)(f, "btn_OK").PerformClick()
+            grid = Member(Of DataGridView)(Launch(Of FormSH_3)("SH_3ToolStripMenuItem"), "grd__reg_FormSH2")
+            Assert.Equal({"1", "Group A"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
             Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
-            Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
         <Fact>
         Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
