@@ -468,7 +468,8 @@ Namespace Microsoft.Office.Interop.Excel
             ElseIf TypeOf v Is Date Then
                 data.SetAttribute("Type", Workbook.SS, "DateTime") : data.InnerText = CDate(v).ToString("yyyy-MM-ddTHH:mm:ss.fff")
             ElseIf TypeOf v Is String OrElse TypeOf v Is Char Then
-                data.SetAttribute("Type", Workbook.SS, "String") : data.InnerText = CStr(v)
+                ' A leading apostrophe only marks the entry as text, as in Excel: it is not kept in the value.
+                data.SetAttribute("Type", Workbook.SS, "String") : data.InnerText = If(CStr(v).StartsWith("'"), CStr(v).Substring(1), CStr(v))
             Else
                 data.SetAttribute("Type", Workbook.SS, "Number") : data.InnerText = Convert.ToDouble(v).ToString("R", Globalization.CultureInfo.InvariantCulture)
             End If

@@ -107,6 +107,20 @@ Namespace Registers
             GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellMouseEventArgs(col, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
         End Sub
 
+        ''' <summary>Answers the next save dialog whose file name starts so with a file of the test's folder; gives its path.</summary>
+        Protected Function SaveAs(ByVal proposed As String, ByVal name As String) As String
+            Dim target = Path.Combine(Folder, name)
+            Answers(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)) =
+                Sub(f)
+                    Dim walk As Func(Of Control, IEnumerable(Of Control)) = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(walk(x)))
+                    Dim box = walk(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text.StartsWith(proposed))
+                    If box Is Nothing Then f.Close() : Exit Sub
+                    box.Text = target
+                    walk(f).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Save").PerformClick()
+                End Sub
+            Return target
+        End Function
+
         ''' <summary>True when the control shows inside its container with a size, and no sibling in front of it covers it.</summary>
         Protected Shared Function Reachable(ByVal c As Control) As Boolean
             Dim p = c.Parent

@@ -117,10 +117,10 @@ Namespace Registers
         End Sub
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
-        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|'01/04/2026|500000|State Bank")>
-        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|'2026-05-01")>
-        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|'01/05/2026")>
-        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|'01/05/2026")>
+        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
+        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|2026-05-01")>
+        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|01/05/2026")>
+        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|01/05/2026")>
         <InlineData("FrmMBP_3Excel", "INSERT INTO tbl_RegisterMBP_3 (NamePerson, DateResoulation) VALUES ('P Rao', 20260501)", "N15 Y15", "P Rao|01/05/2026")>
         Public Sub ExcelLayoutsFillTheWorkbookFromTheSavedRows(ByVal name As String, ByVal sql As String, ByVal cells As String, ByVal expected As String)
             Assert.True(New W23ACDALC.BaseDALC(1).Delete(sql, BrasatiaException.BrasatiaException.getNewObject()))
@@ -171,23 +171,47 @@ Namespace Registers
             Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
         End Sub
         <Fact>
-        Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
-            Dim frm = Open(New FormSH_6)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub SweatEquityOptionsRegisterSavesARowThatItsExcelLayoutShows()
+            ' SH-6 from its menu item (normal layout), on an empty register.
+            Dim frm = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "K Iyer"
-            row.Cells(2).Value = "10"
-            row.Cells(4).Value = New Date(2026, 7, 1)
-            row.Cells(6).Value = New Date(2026, 8, 1)
+            TypeIn(grid, 0, 2, "10")
+            TypeIn(grid, 0, 4, New Date(2026, 7, 1).ToString("d"))
+            TypeIn(grid, 0, 6, New Date(2026, 8, 1).ToString("d"))
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM RegisterSH_6")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
-            Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
+            Assert.Equal("10", CStr(grid.Rows(0).Cells(2).Value))
+            ' The Excel layout from the same menu item, for the period asked, writes the saved row.
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sh_6.xls"), IO.Path.Combine(Application.StartupPath, "sh_6.xls"), True)
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                  Member(Of RadioButton)(f, "rb_excel").Checked = True
+                                                  Member(Of Button)(f, "btn_OK").PerformClick()
+                                              End Sub
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            Dim sheet As Object = Member(Of Object)(Launch(Of FormSH_6_Excel)("SH_6ToolStripMenuItem"), "frmWorksheet1").ActiveDocument.ActiveSheet
+            For i = 1 To 50
+                If CStr(sheet.Range("E2000").Value) <> "" Then Exit For
+                Pump()
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal("2026-07-01", CStr(sheet.Range("E2000").Value))
+            ' A row typed in the sheet is saved; Export writes the sheet to the file the user names.
+            Dim excel = gg_MdiMain.MdiChildren.OfType(Of FormSH_6_Excel)().Single()
+            For Each cell In {"M2001=R Iyer", "N2001=20", "E2001=2026-09-01", "H2001=5", "P2001=12.5", "Q2001=5", "T2001=0", "U2001=15", "V2001=0"}
+                sheet.Range(cell.Split("="c)(0)).Value = cell.Split("="c)(1)
+            Next
+            Member(Of Button)(excel, "btn_save").PerformClick()
+            Assert.Equal({"", "R Iyer"}, Rows("SELECT * FROM RegisterSH_6 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Name_of_the_Grant"))))
+            Dim target = SaveAs("sh_6", "sh6.xls")
+            Member(Of Button)(excel, "btn_export").PerformClick()
+            Assert.Contains("R Iyer", IO.File.ReadAllText(target))
         End Sub
         <Fact>
         Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
@@ -255,6 +279,31 @@ Namespace Registers
             grid = Member(Of DataGridView)(Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem"), "grd__reg_FormCHG4")
             Assert.Equal({"K Rao", "S Iyer"}, {CStr(grid.Rows(0).Cells(5).Value), CStr(grid.Rows(1).Cells(5).Value)})
             Assert.Equal("12 MG Road", CStr(grid.Rows(0).Cells(5).Tag))
+        End Sub
+        <Fact>
+        Public Sub KmpRegisterExcelLayoutChecksTheTypedRowAndExportsIt()
+            Dim template = IO.Path.Combine(Application.StartupPath, "XBRLTemplate", "kmp1.xls")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(template))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"), template, True)
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                  Member(Of RadioButton)(f, "rb_excel").Checked = True
+                                                  Member(Of Button)(f, "btn_OK").PerformClick()
+                                              End Sub
+            Dim frm = Launch(Of RegisterKmp_Ex)("RegisterToolStripMenuItem")
+            Dim sheet As Object = Member(Of Object)(frm, "AxFramerControl2Kmpmoneyfin").ActiveDocument.ActiveSheet
+            For Each cell In {"B6=Acme Holdings", "C6=100", "D6=Equity", "E6=10", "F6=01/05/2026", "G6=1000", "H6=0", "J6=0", "K6=0", "L6=100"}
+                sheet.Range(cell.Split("="c)(0)).Value = cell.Split("="c)(1)
+            Next
+            ' Save checks the typed row column by column (the register's own table is a hidden value).
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            save.PerformClick()
+            ' Export writes the sheet to the file the user names.
+            Dim target = SaveAs("KMP_", "kmp.xls")
+            Dim export = Member(Of Button)(frm, "btn_export")
+            Assert.True(Reachable(export))
+            export.PerformClick()
+            Assert.Contains("Acme Holdings", IO.File.ReadAllText(target))
         End Sub
         <Fact>
         Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
