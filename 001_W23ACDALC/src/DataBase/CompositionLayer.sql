@@ -5481,3 +5481,8 @@ CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr],
 -- h44
 -- The directors as the MGT-7 import (ClsImportNewMGT7) finds them again by PAN and by name.
 CREATE VIEW [DirectorList] AS SELECT ID AS DirectorId, PAN AS PANNO, FName, MName, LName FROM DirectorMast;
+-- h50
+-- The date the registers' period filters read: MBP-3 (MBP_3_DALC.GetData: symd) lists the investments made in
+-- the period, SH-6 (Form_SH6_DALC.GetData: tDate) the options vested in it.
+ALTER TABLE [tbl_RegisterMBP_3] ADD COLUMN [symd] INT GENERATED ALWAYS AS ([DateInvestment]) VIRTUAL;
+ALTER TABLE [RegisterSH_6] ADD COLUMN [tDate] INT GENERATED ALWAYS AS ([Date_on_which_the_Option_Vested]) VIRTUAL;

@@ -279,6 +279,15 @@ Namespace Registers
             grid = Member(Of DataGridView)(Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem"), "grd__reg_FormCHG4")
             Assert.Equal({"K Rao", "S Iyer"}, {CStr(grid.Rows(0).Cells(5).Value), CStr(grid.Rows(1).Cells(5).Value)})
             Assert.Equal("12 MG Road", CStr(grid.Rows(0).Cells(5).Tag))
+            ' Shown for a period ticked on the screen: only the investment made in it.
+            Dim frm2 = gg_MdiMain.MdiChildren.OfType(Of RegisterMBP_3)().Last()
+            For Each p In {Member(Of DateTimePicker)(frm2, "dtp_Dated"), Member(Of DateTimePicker)(frm2, "dtp_from")}
+                p.Checked = True
+            Next
+            Member(Of DateTimePicker)(frm2, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm2, "dtp_from").Value = New Date(2026, 6, 30)
+            Member(Of Button)(frm2, "btn_OK").PerformClick()
+            Assert.Equal({"K Rao", Nothing}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(5).Value)))
         End Sub
         <Fact>
         Public Sub KmpRegisterExcelLayoutChecksTheTypedRowAndExportsIt()
