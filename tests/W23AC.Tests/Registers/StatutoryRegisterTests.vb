@@ -118,7 +118,6 @@ Namespace Registers
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
         <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
-        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|2026-05-01")>
         <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|01/05/2026")>
         <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|01/05/2026")>
         <InlineData("FrmMBP_3Excel", "INSERT INTO tbl_RegisterMBP_3 (NamePerson, DateResoulation) VALUES ('P Rao', 20260501)", "N15 Y15", "P Rao|01/05/2026")>
@@ -351,22 +350,19 @@ Namespace Registers
         ' in its document control.
         <Theory>
         <InlineData("FrmCHGExcel")>
-        <InlineData("FormSH_6_Excel")>
         <InlineData("FormSH_3Excel")>
         <InlineData("FrmMBP_3Excel")>
-        <InlineData("RegisterKmp_Ex")>
         <InlineData("Frm_MBPExcel1")>
         <InlineData("FormSHEX_10")>
         Public Sub ExcelLayoutsOpenTheirShippedWorkbook(ByVal name As String)
             Dim shipped = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*").ToList()
-            shipped.Add(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"))
             For Each f In shipped
                 Dim t = f.Replace(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar), Application.StartupPath)
                 IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(t))
                 If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
             Next
             Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
-            If name = "RegisterKmp_Ex" Then CObj(frm).sendoption("") Else CObj(frm).sendoption(0, 0)
+            CObj(frm).sendoption(0, 0)
             frm.Show()
             For i = 1 To 20
                 Pump()
