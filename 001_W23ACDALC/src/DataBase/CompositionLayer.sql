@@ -5546,3 +5546,8 @@ INSERT INTO [MasterDetail_MGT14] ([ElementName], [Children], [DataType], [Master
 -- h49
 -- Certificate of no INC (FormNoINC): its Fill helpers find a saved answer by its tag in a TAG column.
 ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) VIRTUAL;
+-- h50
+-- The date the registers' period filters read: MBP-3 (MBP_3_DALC.GetData: symd) lists the investments made in
+-- the period, SH-6 (Form_SH6_DALC.GetData: tDate) the options vested in it.
+ALTER TABLE [tbl_RegisterMBP_3] ADD COLUMN [symd] INT GENERATED ALWAYS AS ([DateInvestment]) VIRTUAL;
+ALTER TABLE [RegisterSH_6] ADD COLUMN [tDate] INT GENERATED ALWAYS AS ([Date_on_which_the_Option_Vested]) VIRTUAL;

@@ -74,6 +74,20 @@ Namespace Registers
             Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
         End Sub
         <Fact>
+        Public Sub LoansRegisterDetailsOpensThePrintDialogWithItsButtonsInPlace()
+            ' MBP from its menu item; Details opens princhg, which loads the company's directors.
+            Dim frm = Launch(Of Form_MBP)("MBPToolStripMenuItem")
+            Dim details = Member(Of Button)(frm, "Button1")
+            Assert.True(Reachable(details))
+            Dim placed As Boolean
+            Answers(GetType(princhg)) = Sub(f)
+                                            placed = Reachable(Member(Of Button)(f, "btn_print")) AndAlso Reachable(Member(Of Button)(f, "btnClose"))
+                                            Member(Of Button)(f, "btnClose").PerformClick()
+                                        End Sub
+            details.PerformClick()
+            Assert.True(placed, String.Join(" | ", Messages))
+        End Sub
+        <Fact>
         Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
             Dim bll As New W23ACBLL.Form_SH2_BLL
             bll.Data_From_SH2.S_No = 1
@@ -103,10 +117,9 @@ Namespace Registers
         End Sub
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
-        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|'01/04/2026|500000|State Bank")>
-        <InlineData("FormSH_6_Excel", "INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260501)", "M2000 E2000", "R Iyer|'2026-05-01")>
-        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|'01/05/2026")>
-        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|'01/05/2026")>
+        <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
+        <InlineData("FormSH_3Excel", "INSERT INTO Tbl_SHReg3 (Allottee_Name, Issue_Date) VALUES ('K Das', 20260501)", "D2 H2", "K Das|01/05/2026")>
+        <InlineData("Frm_MBPExcel1", "INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", "E2 O2", "N Shah|01/05/2026")>
         <InlineData("FrmMBP_3Excel", "INSERT INTO tbl_RegisterMBP_3 (NamePerson, DateResoulation) VALUES ('P Rao', 20260501)", "N15 Y15", "P Rao|01/05/2026")>
         Public Sub ExcelLayoutsFillTheWorkbookFromTheSavedRows(ByVal name As String, ByVal sql As String, ByVal cells As String, ByVal expected As String)
             Assert.True(New W23ACDALC.BaseDALC(1).Delete(sql, BrasatiaException.BrasatiaException.getNewObject()))
@@ -126,121 +139,179 @@ Namespace Registers
             Assert.Equal(expected, read())
         End Sub
         <Fact>
-        Public Sub ContractsRegisterSavesItsRowsAndListsThemAgain()
-            Dim frm = Open(New RegisterMBP_4)
-            frm.sendoption(0, 0)
-            frm.Show()
-            For i = 1 To 10
-                Pump()
-                Threading.Thread.Sleep(30)
-            Next
-            ' The period listed: dtp_Dated starts it, dtp_from ends it.
-            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
-            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
+        Public Sub ContractsRegisterSavesBothGridsAndListsThemOnReopen()
+            ' MBP-4 from its menu item, which gives no period: every saved row is listed.
+            Dim frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "DgvDirconcerned")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(3).Value = "Nova Traders"
-            row.Cells(8).Value = New Date(2026, 9, 15)
-            row.Cells(15).Value = 120000
-            Member(Of Button)(frm, "btnSave").PerformClick()
+            TypeIn(grid, 0, 3, "Nova Traders")
+            TypeIn(grid, 0, 8, New Date(2026, 9, 15).ToString("d"))
+            TypeIn(grid, 0, 15, "120000")
+            Dim grid2 = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            TypeIn(grid2, 0, 1, "Orion Ltd")
+            TypeIn(grid2, 0, 2, "K Iyer")
+            TypeIn(grid2, 0, 4, New Date(2026, 6, 1).ToString("d"))
+            Dim save = Member(Of Button)(frm, "btnSave")
+            Assert.True(Reachable(save))
+            save.PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_4")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal(20260915L, CLng(saved.Rows(0)("Date_ofmeeting")))
-            ' Listed again with its stored id and meeting date; a second save updates, not adds.
-            Assert.True(CLng(grid.Rows(0).Cells(0).Value) > 0)
-            Assert.Equal("Nova Traders", CStr(grid.Rows(0).Cells(3).Value))
-            Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
-            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Equal({"Nova Traders", "20260915"}, {CStr(saved.Rows(0)("Party_Name")), CStr(saved.Rows(0)("Date_ofmeeting"))})
+            Assert.Equal(20260601L, CLng(Rows("SELECT * FROM tbl_RegisterMBP_42").Rows.Cast(Of DataRow).Single()("dateofInterst")))
+            ' A second save updates, not adds.
+            save.PerformClick()
             Pump()
             Assert.Equal(1, Rows("SELECT * FROM tbl_RegisterMBP_4").Rows.Count)
+            frm.Close()
+            frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
+            grid = Member(Of DataGridView)(frm, "DgvDirconcerned")
+            grid2 = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
+            Assert.Equal({"Nova Traders", "Orion Ltd"}, {CStr(grid.Rows(0).Cells(3).Value), CStr(grid2.Rows(0).Cells(1).Value)})
+            Assert.Equal(New Date(2026, 9, 15), CDate(grid.Rows(0).Cells(8).Value))
         End Sub
         <Fact>
-        Public Sub ContractsRegistersSecondGridSavesItsRowsAndListsThemAgain()
-            Dim frm = Open(New RegisterMBP_4)
-            frm.sendoption(0, 0)
-            frm.Show()
-            For i = 1 To 10
-                Pump()
-                Threading.Thread.Sleep(30)
-            Next
-            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
-            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2027, 3, 31)
-            Dim grid = Member(Of DataGridView)(frm, "DataGridMBP_4ii")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "Orion Ltd"
-            row.Cells(2).Value = "K Iyer"
-            row.Cells(4).Value = New Date(2026, 6, 1)
-            Member(Of Button)(frm, "btnSave").PerformClick()
-            Pump()
-            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_42")
-            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal(20260601L, CLng(saved.Rows(0)("dateofInterst")))
-            Assert.Equal({"Orion Ltd", "K Iyer"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
-            Assert.Equal(New Date(2026, 6, 1), CDate(grid.Rows(0).Cells(4).Value))
-        End Sub
-        <Fact>
-        Public Sub SweatEquityOptionsRegisterSavesARowWithCalendarDates()
-            Dim frm = Open(New FormSH_6)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub SweatEquityOptionsRegisterSavesARowThatItsExcelLayoutShows()
+            ' SH-6 from its menu item (normal layout), on an empty register.
+            Dim frm = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "K Iyer"
-            row.Cells(2).Value = "10"
-            row.Cells(4).Value = New Date(2026, 7, 1)
-            row.Cells(6).Value = New Date(2026, 8, 1)
+            TypeIn(grid, 0, 2, "10")
+            TypeIn(grid, 0, 4, New Date(2026, 7, 1).ToString("d"))
+            TypeIn(grid, 0, 6, New Date(2026, 8, 1).ToString("d"))
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM RegisterSH_6")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
-            Assert.Equal("K Iyer", CStr(grid.Rows(0).Cells(1).Value))
+            Assert.Equal("10", CStr(grid.Rows(0).Cells(2).Value))
+            ' The Excel layout from the same menu item, for the period asked, writes the saved row.
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sh_6.xls"), IO.Path.Combine(Application.StartupPath, "sh_6.xls"), True)
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                  Member(Of RadioButton)(f, "rb_excel").Checked = True
+                                                  Member(Of Button)(f, "btn_OK").PerformClick()
+                                              End Sub
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            Dim sheet As Object = Member(Of Object)(Launch(Of FormSH_6_Excel)("SH_6ToolStripMenuItem"), "frmWorksheet1").ActiveDocument.ActiveSheet
+            For i = 1 To 50
+                If CStr(sheet.Range("E2000").Value) <> "" Then Exit For
+                Pump()
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal("2026-07-01", CStr(sheet.Range("E2000").Value))
+            ' A row typed in the sheet is saved; Export writes the sheet to the file the user names.
+            Dim excel = gg_MdiMain.MdiChildren.OfType(Of FormSH_6_Excel)().Single()
+            For Each cell In {"M2001=R Iyer", "N2001=20", "E2001=2026-09-01", "H2001=5", "P2001=12.5", "Q2001=5", "T2001=0", "U2001=15", "V2001=0"}
+                sheet.Range(cell.Split("="c)(0)).Value = cell.Split("="c)(1)
+            Next
+            Member(Of Button)(excel, "btn_save").PerformClick()
+            Assert.Equal({"", "R Iyer"}, Rows("SELECT * FROM RegisterSH_6 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Name_of_the_Grant"))))
+            Dim target = SaveAs("sh_6", "sh6.xls")
+            Member(Of Button)(excel, "btn_export").PerformClick()
+            Assert.Contains("R Iyer", IO.File.ReadAllText(target))
         End Sub
         <Fact>
-        Public Sub SweatEquityRegisterSavesAndListsARowAndStillAsksForTheShareholder()
-            Dim frm = Open(New FormSH_3)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
+            ' SH-3 from its menu item, on an empty register.
+            Dim frm = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(2).Value = "Group A"
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            TypeIn(grid, 0, 2, "Group A")
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            ' The entry number (read-only column 1) is given; the dates are still asked for.
+            Assert.Equal("1", CStr(grid.Rows(0).Cells(1).Value))
+            save.PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM Tbl_SHReg3").Rows.Count)
-            row.Cells(1).Value = "N Das"
-            row.Cells(5).Value = New Date(2026, 8, 1)
-            row.Cells(6).Value = New Date(2026, 8, 15)
-            row.Cells(7).Value = New Date(2026, 9, 1)
-            For Each c In {8, 9, 10, 11, 12, 13, 16, 18, 19, 21}
-                If row.Cells(c).Value Is Nothing Then row.Cells(c).Value = If(c = 16 OrElse c = 18, CObj(New Date(2027, 9, 1)), "1")
+            For Each c In {5, 6, 7}
+                TypeIn(grid, 0, c, New Date(2026, 8, c).ToString("d"))
             Next
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            For Each c In {8, 9, 10, 11, 12, 19, 21}
+                TypeIn(grid, 0, c, "1")
+            Next
+            TypeIn(grid, 0, 16, New Date(2027, 9, 1).ToString("d"))
+            TypeIn(grid, 0, 18, New Date(2027, 9, 1).ToString("d"))
+            save.PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM Tbl_SHReg3")
-            Assert.Equal(1, saved.Rows.Count)
-            Assert.Equal(20260901L, CLng(saved.Rows(0)("Issue_Date")))
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({"1", "Group A", "20260807"}, {CStr(saved.Rows(0)("Refernce_Contract_Entry")), CStr(saved.Rows(0)("Allottee_Name")), CStr(saved.Rows(0)("Issue_Date"))})
+            frm.Close()
+            Answers(GetType(selectdate)) = Sub(f) Member(Of Button)(f, "btn_OK").PerformClick()
+            grid = Member(Of DataGridView)(Launch(Of FormSH_3)("SH_3ToolStripMenuItem"), "grd__reg_FormSH2")
+            Assert.Equal({"1", "Group A"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
             Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
-            Assert.Equal("N Das", CStr(grid.Rows(0).Cells(1).Value))
         End Sub
         <Fact>
-        Public Sub InvestmentsRegisterSavesARowWithACalendarDateAndListsIt()
-            Dim frm = Open(New RegisterMBP_3)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+        Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
+            ' MBP-3 from its menu item; the register is empty, so no period is asked for.
+            Dim frm = Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = "1"
-            row.Cells(2).Value = "Beta Ltd"
-            row.Cells(3).Value = New Date(2026, 10, 1)
-            Field(Of Button)(frm, "btn_save").PerformClick()
+            TypeIn(grid, 0, 4, New Date(2026, 5, 1).ToString("d"))
+            TypeIn(grid, 0, 5, "K Rao")
+            TypeIn(grid, 0, 7, "k@rao.in")
+            ' The address is the note its button opens.
+            Answers(GetType(Frm_Remark)) = Sub(f)
+                                               Field(Of TextBox)(f, "txt_FootNote").Text = "12 MG Road"
+                                               Field(Of Button)(f, "btn_Save").PerformClick()
+                                           End Sub
+            ClickCell(grid, 0, 6)
+            TypeIn(grid, 1, 5, "S Iyer")
+            TypeIn(grid, 1, 10, "Equity")
+            TypeIn(grid, 1, 11, "500")
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            save.PerformClick()
             Pump()
-            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP_3")
-            Assert.Equal(1, saved.Rows.Count)
-            Assert.Equal(20261001L, CLng(saved.Rows(0)("DateResoulation")))
-            Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            Dim saved = Rows("SELECT NamePerson, Address, EmailId, DateInvestment, ClassSecurity, NumberSecurity FROM tbl_RegisterMBP_3 ORDER BY Id")
+            Assert.True(2 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({"K Rao", "12 MG Road", "k@rao.in", "20260501"}, saved.Rows(0).ItemArray.Take(4).Select(Function(v) CStr(v)))
+            Assert.Equal({"S Iyer", "Equity", "500"}, {CStr(saved.Rows(1)(0)), CStr(saved.Rows(1)(4)), CStr(saved.Rows(1)(5))})
+            frm.Close()
+            ' Reopened for the year chosen (the register now holds rows, so the period is asked for).
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            grid = Member(Of DataGridView)(Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem"), "grd__reg_FormCHG4")
+            Assert.Equal({"K Rao", "S Iyer"}, {CStr(grid.Rows(0).Cells(5).Value), CStr(grid.Rows(1).Cells(5).Value)})
+            Assert.Equal("12 MG Road", CStr(grid.Rows(0).Cells(5).Tag))
+            ' Shown for a period ticked on the screen: only the investment made in it.
+            Dim frm2 = gg_MdiMain.MdiChildren.OfType(Of RegisterMBP_3)().Last()
+            For Each p In {Member(Of DateTimePicker)(frm2, "dtp_Dated"), Member(Of DateTimePicker)(frm2, "dtp_from")}
+                p.Checked = True
+            Next
+            Member(Of DateTimePicker)(frm2, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm2, "dtp_from").Value = New Date(2026, 6, 30)
+            Member(Of Button)(frm2, "btn_OK").PerformClick()
+            Assert.Equal({"K Rao", Nothing}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(5).Value)))
+        End Sub
+        <Fact>
+        Public Sub KmpRegisterExcelLayoutChecksTheTypedRowAndExportsIt()
+            Dim template = IO.Path.Combine(Application.StartupPath, "XBRLTemplate", "kmp1.xls")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(template))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"), template, True)
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                  Member(Of RadioButton)(f, "rb_excel").Checked = True
+                                                  Member(Of Button)(f, "btn_OK").PerformClick()
+                                              End Sub
+            Dim frm = Launch(Of RegisterKmp_Ex)("RegisterToolStripMenuItem")
+            Dim sheet As Object = Member(Of Object)(frm, "AxFramerControl2Kmpmoneyfin").ActiveDocument.ActiveSheet
+            For Each cell In {"B6=Acme Holdings", "C6=100", "D6=Equity", "E6=10", "F6=01/05/2026", "G6=1000", "H6=0", "J6=0", "K6=0", "L6=100"}
+                sheet.Range(cell.Split("="c)(0)).Value = cell.Split("="c)(1)
+            Next
+            ' Save checks the typed row column by column (the register's own table is a hidden value).
+            Dim save = Member(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            save.PerformClick()
+            ' Export writes the sheet to the file the user names.
+            Dim target = SaveAs("KMP_", "kmp.xls")
+            Dim export = Member(Of Button)(frm, "btn_export")
+            Assert.True(Reachable(export))
+            export.PerformClick()
+            Assert.Contains("Acme Holdings", IO.File.ReadAllText(target))
         End Sub
         <Fact>
         Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
@@ -279,22 +350,19 @@ Namespace Registers
         ' in its document control.
         <Theory>
         <InlineData("FrmCHGExcel")>
-        <InlineData("FormSH_6_Excel")>
         <InlineData("FormSH_3Excel")>
         <InlineData("FrmMBP_3Excel")>
-        <InlineData("RegisterKmp_Ex")>
         <InlineData("Frm_MBPExcel1")>
         <InlineData("FormSHEX_10")>
         Public Sub ExcelLayoutsOpenTheirShippedWorkbook(ByVal name As String)
             Dim shipped = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*").ToList()
-            shipped.Add(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"))
             For Each f In shipped
                 Dim t = f.Replace(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar), Application.StartupPath)
                 IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(t))
                 If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
             Next
             Dim frm As Form = Open(CType(Activator.CreateInstance(GetType(FrmCHGExcel).Assembly.GetType("NORROTIA." & name)), Form))
-            If name = "RegisterKmp_Ex" Then CObj(frm).sendoption("") Else CObj(frm).sendoption(0, 0)
+            CObj(frm).sendoption(0, 0)
             frm.Show()
             For i = 1 To 20
                 Pump()
