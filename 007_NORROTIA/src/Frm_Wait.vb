@@ -30,6 +30,13 @@ Public Class frm_wait
 
     End Sub
 
+    ' Mono drops a Close (WM_CLOSE) while another form shown with ShowDialog is active, as the company
+    ' master and the login are: the wait window then closes as it does on Windows.
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        If m.Msg = &H10 AndAlso Not Modal Then Dispose() : Return
+        MyBase.WndProc(m)
+    End Sub
+
     Private Sub Frm_wait_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.Escape Then
