@@ -11,10 +11,6 @@ Partial Class frm_Form23_NewOrUpdate
     Friend NotInheritable Class ENMR
         Public Shared Resource_Err_Info As Object
     End Class
-    ' The chooser is owned by the main window, so it stays in front of it.
-    Private Sub OwnedByMain(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If Owner Is Nothing AndAlso gg_MdiMain IsNot Nothing Then Owner = gg_MdiMain
-    End Sub
     ' The window the opened filing is shown in: the main window.
     Friend ReadOnly Property frm_menu23AC_xbrl As Form
         Get

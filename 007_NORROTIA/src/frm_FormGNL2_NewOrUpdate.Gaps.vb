@@ -7,10 +7,6 @@ Partial Class frm_FormGNL2_NewOrUpdate
         Dim d As Object = WebControlCS.UtilHelper.CheckDate(value)
         Return TypeOf d Is Date AndAlso CDate(d) > CDate(limit)
     End Function
-    ' The chooser is owned by the main window, so it stays in front of it.
-    Private Sub OwnedByMain(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If Owner Is Nothing AndAlso mdi_Main IsNot Nothing Then Owner = mdi_Main
-    End Sub
     Friend Function CtoO(ByVal value As Object) As Object
         ' A database value as an object: null becomes Nothing.
         If IsDBNull(value) Then Return Nothing

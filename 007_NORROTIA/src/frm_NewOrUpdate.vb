@@ -171,9 +171,6 @@ Public Class frm_NewOrUpdate
         End If
     End Sub
     Private Sub frm_NewOrUpdate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The main window is shown as a dialog, which the window manager keeps above the program's
-        ' other windows: owned by it, the list stays in front.
-        If Me.Owner Is Nothing AndAlso gg_MdiMain IsNot Nothing AndAlso gg_MdiMain IsNot Me Then Me.Owner = gg_MdiMain
         bkw_loaddata.RunWorkerAsync()
     End Sub
 #End Region

@@ -533,8 +533,10 @@ Public Class frm_Splash
         End If
         ShowLogIn()
         gg_MdiMain = New MdiMain
-        Dim dresMain As DialogResult = gg_MdiMain.ShowDialog()
-        Close()
+        ' Shown modeless: Mono keeps a modal main window above, and takes the focus back from, every
+        ' window the program opens beside it. The program still ends when the main window closes.
+        AddHandler gg_MdiMain.FormClosed, Sub() Close()
+        gg_MdiMain.Show()
 
     End Sub
 

@@ -44,8 +44,6 @@ Namespace EForms1
             Dim list = Field(Of ListView)(chooser, "lvw_FormGNL2_2_Data")
             Assert.Equal(1, list.Items.Count)
             Assert.Equal("30/06/2020", list.Items(0).SubItems(1).Text)
-            ' It is owned by the main window, so it stays in front of it.
-            Assert.Same(Main, chooser.Owner)
             list.Items(0).Selected = True
             Field(Of Button)(chooser, "btn_update").PerformClick()
             Pump(1500)
