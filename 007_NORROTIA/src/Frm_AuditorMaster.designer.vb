@@ -1433,7 +1433,7 @@ Partial Class Frm_AuditorMaster
         Me.btn_Apply.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Apply.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_Apply.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Apply.Location = New System.Drawing.Point(380, 531)
+        Me.btn_Apply.Location = New System.Drawing.Point(380, 522)
         Me.btn_Apply.Name = "btn_Apply"
         Me.btn_Apply.Size = New System.Drawing.Size(85, 27)
         Me.btn_Apply.TabIndex = 99
@@ -1445,7 +1445,7 @@ Partial Class Frm_AuditorMaster
         Me.Btn_Close.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.Btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Btn_Close.Location = New System.Drawing.Point(471, 531)
+        Me.Btn_Close.Location = New System.Drawing.Point(471, 522)
         Me.Btn_Close.Name = "Btn_Close"
         Me.Btn_Close.Size = New System.Drawing.Size(82, 27)
         Me.Btn_Close.TabIndex = 100

@@ -38,7 +38,7 @@ Partial Public Class Frm_DirectorMas
     ''' AddDirectorAddress. A single Insert call then writes both using dbconstr, so each staging
     ''' call must come after the assignments it collects.
     ''' </summary>
-    Private Sub SaveMasterData() Handles btn_SaveDir.Click, Btngenerate.Click
+    Private Sub SaveMasterData() Handles btn_SaveDir.Click
         BrasatiaEx = BrasatiaException.BrasatiaException.getNewObject
         oDirMaster = New W23ACBLL.DirectorMaster
         oFrmWait = New frm_wait

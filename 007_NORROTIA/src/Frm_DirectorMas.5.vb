@@ -76,6 +76,8 @@ Partial Public Class Frm_DirectorMas
 
     Private Sub ListDirector_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
+        FillTitles()
+        GetDirecotList()
         ' Starting the worker raises DoWork, which binds the form data; RunWorkerCompleted then
         ' reselects a director if prileg or bindcorp is set.
         Me._BGW.RunWorkerAsync()

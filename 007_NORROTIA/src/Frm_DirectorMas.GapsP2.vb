@@ -23,7 +23,8 @@ Partial Public Class Frm_DirectorMas
     Private Const CS_Table_DirMaster_Field_PAN As String = "PAN"
     Private Const CS_Table_DirmMster_Field_FName As String = "FName"
     Private Const CS_Table_DirmMster_Field_LName As String = "LName"
-    Private Const ConstDateNull As String = ""
+    ' "No date": the number the loader (ModifyDirectorList) reads as no resignation date.
+    Private Const ConstDateNull As Double = 0
     Private Const AA As String = ""
     Private Const M48_STR03 As String = ""
     Private Const WebC4AppMsgheader As String = ""

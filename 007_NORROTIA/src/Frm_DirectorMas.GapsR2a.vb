@@ -144,6 +144,13 @@ Partial Public Class Frm_DirectorMas
         Next
     End Sub
 
+    ''' <summary>Lists the designation master's designations in cmb_Title; the save stores the chosen one's Id.</summary>
+    Private Sub FillTitles()
+        cmb_Title.DataSource = New DesignationMaster().GetDesigList().Tables(W23ACDALC.DatabaseSetup.TranMasTable)
+        cmb_Title.DisplayMember = "Designation"
+        cmb_Title.ValueMember = "Id"
+    End Sub
+
     ''' <summary>The director list is loaded by GetDirecotList just before; nothing more to load.</summary>
     Private Sub DB_Director()
     End Sub

@@ -5,7 +5,7 @@ Partial Class Frm_DirectorMas
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.FormClosing, Me.KeyDown, txt_edited.KeyPress, wct_DeclarationSPan.SelectedIndexChanged, Lvw_ShowDetails.ColumnClick, BckGrndwrk_ExportFile.RunWorkerCompleted, BckGrndwrk_ExportFile.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim CBalloonToolTip1 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip
         Dim CBalloonToolTip2 As WebControl.CBalloonToolTip = New WebControl.CBalloonToolTip
@@ -274,9 +274,9 @@ Partial Class Frm_DirectorMas
         Me.Btngenerate.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Btngenerate.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.Btngenerate.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Btngenerate.Location = New System.Drawing.Point(789, 350)
+        Me.Btngenerate.Location = New System.Drawing.Point(38, 18)
         Me.Btngenerate.Name = "Btngenerate"
-        Me.Btngenerate.Size = New System.Drawing.Size(2, 0)
+        Me.Btngenerate.Size = New System.Drawing.Size(80, 30)
         Me.Btngenerate.TabIndex = 22
         Me.Btngenerate.Text = "Save"
         Me.Btngenerate.UseVisualStyleBackColor = True
@@ -807,7 +807,7 @@ Partial Class Frm_DirectorMas
         'lbl_Declarationname
         '
         Me.lbl_Declarationname.AutoSize = True
-        Me.lbl_Declarationname.Location = New System.Drawing.Point(104, 14)
+        Me.lbl_Declarationname.Location = New System.Drawing.Point(11, 14)
         Me.lbl_Declarationname.Name = "lbl_Declarationname"
         Me.lbl_Declarationname.Size = New System.Drawing.Size(49, 14)
         Me.lbl_Declarationname.TabIndex = 2
@@ -1114,7 +1114,7 @@ Partial Class Frm_DirectorMas
         'Lbl_Declaration
         '
         Me.Lbl_Declaration.AutoSize = True
-        Me.Lbl_Declaration.Location = New System.Drawing.Point(11, 14)
+        Me.Lbl_Declaration.Location = New System.Drawing.Point(104, 14)
         Me.Lbl_Declaration.Name = "Lbl_Declaration"
         Me.Lbl_Declaration.Size = New System.Drawing.Size(66, 14)
         Me.Lbl_Declaration.TabIndex = 1
@@ -1310,7 +1310,7 @@ Partial Class Frm_DirectorMas
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(605, 152)
+        Me.Label28.Location = New System.Drawing.Point(516, 80)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(26, 14)
         Me.Label28.TabIndex = 21
@@ -1356,7 +1356,7 @@ Partial Class Frm_DirectorMas
         Me.GroupBox1.Controls.Add(Me.lbl_Maile)
         Me.GroupBox1.Controls.Add(Me.Lbl_Transgender)
         Me.GroupBox1.Controls.Add(Me.Lbl_Female)
-        Me.GroupBox1.Controls.Add(Me.wct_Din)
+        Me.Grp_Dec.Controls.Add(Me.wct_Din)
         Me.GroupBox1.Controls.Add(Me.txt_DirectorDVC)
         Me.GroupBox1.Controls.Add(Me.Label23)
         Me.GroupBox1.Controls.Add(Me.Label29)
@@ -1368,7 +1368,7 @@ Partial Class Frm_DirectorMas
         Me.GroupBox1.Controls.Add(Me.Label20)
         Me.GroupBox1.Controls.Add(Me.txt_DirectorNamedin)
         Me.GroupBox1.Controls.Add(Me.ComboBox2)
-        Me.GroupBox1.Controls.Add(Me.Label24)
+        Me.Grp_Dec.Controls.Add(Me.Label24)
         Me.GroupBox1.Controls.Add(Me.dptNoticeidentitydate)
         Me.GroupBox1.Controls.Add(Me.Label8)
         Me.GroupBox1.Controls.Add(Me.txt_DirectorPassportno)
@@ -1548,7 +1548,7 @@ Partial Class Frm_DirectorMas
         Me.wct_Din.FormattingEnabled = True
         Me.wct_Din.LeaveColor = System.Drawing.Color.White
         Me.wct_Din.LeaveForeColor = System.Drawing.Color.Black
-        Me.wct_Din.Location = New System.Drawing.Point(90, 74)
+        Me.wct_Din.Location = New System.Drawing.Point(11, 212)
         Me.wct_Din.Name = "wct_Din"
         Me.wct_Din.Size = New System.Drawing.Size(164, 22)
         Me.wct_Din.TabIndex = 10
@@ -1763,7 +1763,7 @@ Partial Class Frm_DirectorMas
         '
         Me.Label24.AutoSize = True
         Me.Label24.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label24.Location = New System.Drawing.Point(7, 77)
+        Me.Label24.Location = New System.Drawing.Point(11, 196)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(54, 14)
         Me.Label24.TabIndex = 7
@@ -2043,12 +2043,18 @@ Partial Class Frm_DirectorMas
         Me.GroupBox4.ResumeLayout(False)
         Me.GroupBox4.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
-        Me.btn_SaveDir = New System.Windows.Forms.Button()
-        Me.Controls.Add(Me.btn_SaveDir)
+        ' The save button the save handles is the captioned Save of GroupBox2.
+        Me.btn_SaveDir = Me.Btngenerate
         Me.upddirbtn = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.upddirbtn)
-        Me.lvwDetails = New System.Windows.Forms.ListView()
-        Me.Controls.Add(Me.lvwDetails)
+        ' The directors saved for the company, above the tabs.
+        Me.lvwDetails = New System.Windows.Forms.ListView() With {.Location = New System.Drawing.Point(12, 32), .Size = New System.Drawing.Size(650, 120), .View = System.Windows.Forms.View.Details, .FullRowSelect = True, .Name = "lvwDetails"}
+        Me.lvwDetails.Columns.Add("ID", 40)
+        Me.lvwDetails.Columns.Add("DIN", 120)
+        Me.lvwDetails.Columns.Add("PAN", 120)
+        Me.lvwDetails.Columns.Add("First Name", 170)
+        Me.lvwDetails.Columns.Add("Last Name", 170)
+        Me.gbp_head.Controls.Add(Me.lvwDetails)
         Me.Btn_Finish = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.Btn_Finish)
         Me.Btn_Update = New System.Windows.Forms.Button()
@@ -2295,8 +2301,8 @@ Partial Class Frm_DirectorMas
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
         Me.dtp_Resig = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.dtp_Resig)
-        Me.lbl_resi = New System.Windows.Forms.Label()
-        Me.Controls.Add(Me.lbl_resi)
+        Me.lbl_resi = New System.Windows.Forms.Label() With {.Text = "Date of resignation", .AutoSize = True, .Location = New System.Drawing.Point(380, 196)}
+        Me.Grp_Dec.Controls.Add(Me.lbl_resi)
         Me.btn_GotoDir3 = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.btn_GotoDir3)
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
@@ -2357,12 +2363,16 @@ Partial Class Frm_DirectorMas
         Me.Controls.Add(Me.txt_Website)
         Me.cmd_SaveComp = New System.Windows.Forms.Button()
         Me.Controls.Add(Me.cmd_SaveComp)
-        Me.cmb_Title = New WebControl.WebCombo()
-        Me.Controls.Add(Me.cmb_Title)
+        ' The designation of the director, beside its label under the declaration details.
+        Me.lbl_Title = New System.Windows.Forms.Label() With {.Text = "Designation", .AutoSize = True, .Location = New System.Drawing.Point(180, 196)}
+        Me.Grp_Dec.Controls.Add(Me.lbl_Title)
+        Me.cmb_Title = New WebControl.WebCombo() With {.Location = New System.Drawing.Point(180, 212), .Size = New System.Drawing.Size(180, 22), .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .Name = "cmb_Title"}
+        Me.Grp_Dec.Controls.Add(Me.cmb_Title)
         Me.DtpDOB = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.DtpDOB)
-        Me.DtpDtResignation = New System.Windows.Forms.DateTimePicker()
-        Me.Controls.Add(Me.DtpDtResignation)
+        ' Ticked only for a director who resigned.
+        Me.DtpDtResignation = New System.Windows.Forms.DateTimePicker() With {.Location = New System.Drawing.Point(380, 212), .Size = New System.Drawing.Size(130, 20), .Format = System.Windows.Forms.DateTimePickerFormat.Short, .ShowCheckBox = True, .Checked = False, .Name = "DtpDtResignation"}
+        Me.Grp_Dec.Controls.Add(Me.DtpDtResignation)
         Me.DtpDtApp = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.DtpDtApp)
         Me.Cmb_DpINBasis = New WebControl.WebCombo()
@@ -2618,6 +2628,7 @@ Partial Class Frm_DirectorMas
     Friend WithEvents txt_Website As WebControl.WebTextBox
     Friend WithEvents cmd_SaveComp As System.Windows.Forms.Button
     Friend WithEvents cmb_Title As WebControl.WebCombo
+    Friend WithEvents lbl_Title As System.Windows.Forms.Label
     Friend WithEvents DtpDOB As System.Windows.Forms.DateTimePicker
     Friend WithEvents DtpDtResignation As System.Windows.Forms.DateTimePicker
     Friend WithEvents DtpDtApp As System.Windows.Forms.DateTimePicker

@@ -79,8 +79,9 @@ Partial Class MdiMain
             Return FinYear
         End Get
     End Property
-    Friend Function GetCompCount() As String
-        Return ""
+    ' The company count the title shows after the year is chosen: the one the registration's title shows (GetNoOfSubComp).
+    Friend Function GetCompCount() As Integer
+        Return GetNoOfSubComp()
     End Function
     ' Work is kept per financial year: the main window asks for the year when it loads (frmLoad).
     Friend Const gFinWiseNo As Integer = 1

@@ -44,6 +44,8 @@ Namespace WebControl
             ADDRESS = 0
             Name = 0
             NameInput = 0
+            ' Its only designer (the director master) gives it to the name, PAN and address boxes.
+            DecimalInput = 0
             ' Whole numbers.
             Numeric = 1
             DIGIT = 1
@@ -56,7 +58,6 @@ Namespace WebControl
             IS_CUSTOMTYPE_NUMERIC = 1
             NumericWithMinus = 1
             ' Numbers with as many decimal places as Precision gives.
-            DecimalInput = 2
             Decimals = 2
             Decimal_InputType = 2
             ' Letters and digits.
@@ -311,7 +312,7 @@ Namespace WebControl
 
         Private ReadOnly Property IsNumericType() As Boolean
             Get
-                Return m_InputType = INPUTTYPES_SETTINGS.Numeric OrElse m_InputType = INPUTTYPES_SETTINGS.DecimalInput
+                Return m_InputType = INPUTTYPES_SETTINGS.Numeric OrElse m_InputType = INPUTTYPES_SETTINGS.Decimals
             End Get
         End Property
 

@@ -20,6 +20,8 @@ Namespace CompanyPeople
         Protected ReadOnly Shown As New List(Of String)
         ' The button a message box is answered with (None: it is closed).
         Protected Answer As DialogResult = DialogResult.None
+        ' Answers a dialog the test drives itself (True: answered, so it is not closed).
+        Protected OnDialog As Func(Of Form, Boolean) = Function(f) False
 
         Protected Sub New()
             Folder = Path.Combine(Path.GetTempPath(), "CompanyPeople_" & Guid.NewGuid().ToString("N"))
@@ -47,7 +49,7 @@ Namespace CompanyPeople
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not UnderTest.Contains(f) AndAlso Not TypeOf f Is MdiMain Then
+                If Not UnderTest.Contains(f) AndAlso Not TypeOf f Is MdiMain AndAlso Not OnDialog(f) Then
                     ' Mono's message box draws its text (field msgbox_text) instead of holding it in a control.
                     Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     Shown.Add(f.Text & "|" & If(fi Is Nothing, "", CStr(fi.GetValue(f))))
@@ -68,6 +70,11 @@ Namespace CompanyPeople
         Protected Shared Function Field(Of T As Control)(ByVal form As Control, ByVal name As String) As T
             Return DirectCast(form.Controls.Find(name, True)(0), T)
         End Function
+
+        ' A control a user reaches: it has a size and lies inside its container.
+        Protected Shared Sub AssertPlaced(ByVal c As Control)
+            Assert.True(c.Width > 0 AndAlso c.Height > 0 AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " is not placed inside " & c.Parent.Name)
+        End Sub
 
         ' A control the form holds under a field name but gives no Name.
         Protected Shared Function Member(Of T)(ByVal form As Object, ByVal name As String) As T

@@ -94,6 +94,23 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub YearChosenAtTheYearDialogIsNamedInTheMainWindowsTitle()
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            OnDialog = Function(f)
+                           If Not TypeOf f Is frm_SelectFyear OrElse Not f.Visible Then Return False
+                           Dim cmb = Field(Of ComboBox)(f, "cmb_fyear")
+                           cmb.SelectedIndex = cmb.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = "2023-2024")
+                           Field(Of Button)(f, "btn_ok").PerformClick()
+                           Return True
+                       End Function
+            Invoke(main, "mnu_SelectFY_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(2023, Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear)
+            Assert.Contains("[23AC XBRL]   ( F.Y. April 2023-March 2024 )", main.Text)
+        End Sub
+
+        <Fact>
         Public Sub PeriodSavedComesBackOnReopenAndASecondSaveUpdatesIt()
             Global.Brasatia.Web.WebUtil23AC.FormUtil.FinancialYear = 2023
             For round As Integer = 1 To 2

@@ -9,19 +9,33 @@ Namespace CompanyPeople
 
         <Fact>
         Public Sub DirectorSavedAtTheDirectorMasterIsStoredAndListed()
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
             Dim frm As New Frm_DirectorMas
             frm.Sendoption()
             Open(frm)
-            Field(Of Control)(frm, "wct_Din").Text = "01234567"
-            Field(Of Control)(frm, "txt_DFirstName").Text = "Ravi"
-            Field(Of Control)(frm, "txt_DeclarationLstName").Text = "Sharma"
-            Field(Of Control)(frm, "txt_Pan").Text = "ABCDE1234F"
-            Field(Of Button)(frm, "Btngenerate").PerformClick()
-            Dim row = Query("select DIN, FName, LName, PAN from DirectorMast").Rows.Cast(Of DataRow)().Single()
-            Assert.Equal({"01234567", "Ravi", "Sharma", "ABCDE1234F"}, row.ItemArray.Select(Function(v) CStr(v)))
-            Assert.Equal("Ravi", Member(Of ListView)(frm, "lvwDetails").Items(0).SubItems(3).Text)
+            For Each name As String In {"wct_Din", "txt_DFirstName", "txt_DeclarationLstName", "txt_Pan", "cmb_Title", "DtpDtResignation", "Btngenerate"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            ' Two directors saved one after the other on the same screen; the second one resigned.
+            For Each d In {({"01234567", "Ravi", "Sharma", "ABCDE1234F"}), ({"07654321", "Asha", "Rao", "PQRST6789K"})}
+                Field(Of Control)(frm, "wct_Din").Text = d(0)
+                Field(Of Control)(frm, "txt_DFirstName").Text = d(1)
+                Field(Of Control)(frm, "txt_DeclarationLstName").Text = d(2)
+                Field(Of Control)(frm, "txt_Pan").Text = d(3)
+                Field(Of ComboBox)(frm, "cmb_Title").SelectedIndex = If(d(1) = "Ravi", 0, 1)
+                Field(Of DateTimePicker)(frm, "DtpDtResignation").Checked = d(1) = "Asha"
+                Field(Of Button)(frm, "Btngenerate").PerformClick()
+            Next
+            Assert.Equal({"01234567|Ravi|Sharma|ABCDE1234F|1|0", "07654321|Asha|Rao|PQRST6789K|2|" & Date.Now.ToString("yyyyMMdd")},
+                         Query("select DIN, FName, LName, PAN, DesignationID, DateResignation from DirectorMast").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
             Application.DoEvents()
-            Assert.Contains(Shown, Function(s) s.EndsWith("|Director details saved successfully."))
+            Assert.Equal(2, Shown.Where(Function(s) s.EndsWith("|Director details saved successfully.")).Count)
+            ' Reopened, the screen lists the saved directors.
+            Dim reopened As New Frm_DirectorMas
+            reopened.Sendoption()
+            Open(reopened)
+            Assert.Equal({"Ravi", "Asha"}, Field(Of ListView)(reopened, "lvwDetails").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
         End Sub
 
         <Fact>
@@ -183,6 +197,7 @@ Namespace CompanyPeople
             Dim frm As New Frm_AuditorMaster
             frm.Sendoption()
             Open(frm)
+            AssertPlaced(Member(Of Button)(frm, "btn_Apply"))
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
             Member(Of Button)(frm, "btn_Apply").PerformClick()

@@ -53,7 +53,7 @@ Namespace Controls
 
         <Fact>
         Public Sub DecimalPlacesFollowPrecision()
-            Dim b As TypingBox = Box("1.25", WebControl.WebTextBox.INPUTTYPES_SETTINGS.DecimalInput)
+            Dim b As TypingBox = Box("1.25", WebControl.WebTextBox.INPUTTYPES_SETTINGS.Decimals)
             b.Precision = WebControl.WebTextBox.PRECISION_SETTINGS.TWO
             b.SelectionStart = 4
             Assert.True(b.Rejects("3"c))
