@@ -1461,7 +1461,8 @@ Public Class FormINC_DALC
                 ' The Id is concatenated into the filter text, so callers pass the subscriber key,
                 ' not the row's own Id.
                 i = ParamList.Add("Tbl_dirothInforMation where Tbl_dirothInforMation.SubscriberMasterId=" & Id)
-                i = Tabld.Add("Tbl_dirothInforMation")
+                ' Named as the register of directors (Frmregdir.BindData) reads it.
+                i = Tabld.Add("AdditionalDetails")
                 ComObj.CommandType = CommandType.TableDirect
                 ds = Connection.GetDataSet(ComObj, ParamList, Tabld)
 

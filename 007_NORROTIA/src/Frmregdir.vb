@@ -197,6 +197,8 @@ Public Class Frmregdir
     ''' </summary>
     Private Sub Savedata()
         For ocount As Integer = 0 To Me.grd_InterestDetails.Rows.Count - 1
+            ' The grid's empty row for a new entry holds nothing to save.
+            If Me.grd_InterestDetails.Rows(ocount).IsNewRow Then Continue For
             oForm32_BLL.Data_dirothInforMation.FlagN3 = iFlagNo
             oForm32_BLL.Data_dirothInforMation.MasteId = iPid
             oForm32_BLL.Data_dirothInforMation.CIN = ReadData.gstring(Me.grd_InterestDetails.Rows(ocount).Cells(CIN.Index).Value)

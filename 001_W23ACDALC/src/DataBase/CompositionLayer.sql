@@ -3709,7 +3709,8 @@ CREATE TABLE [Tbl_DirothInformation] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0,
-  [SubscriberMasterId] INT DEFAULT 0
+  -- The director the rows belong to: the register of directors saves it as MasteId and reads and deletes by this name.
+  [SubscriberMasterId] INT GENERATED ALWAYS AS ([MasteId])
 );
 
 CREATE TABLE [Tbl_DirPsntAdd] (

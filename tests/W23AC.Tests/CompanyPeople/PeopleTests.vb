@@ -190,6 +190,28 @@ Namespace CompanyPeople
             Open(frm)
             Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
             Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
+            ' The other directorships typed for the first director come back when he is chosen again.
+            For Each name As String In {"CmbdirName", "grd_InterestDetails", "btn_save"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 0
+            Dim grid = Field(Of DataGridView)(frm, "grd_InterestDetails")
+            For Each other In {({"U11111MH2001PTC111111", "Beta Private Limited", "Director"}), ({"U22222MH2002PTC222222", "Gamma Private Limited", "Managing Director"})}
+                Dim r = grid.Rows(grid.Rows.Add())
+                r.Cells("CIN").Value = other(0)
+                r.Cells("Column1").Value = other(1)
+                r.Cells("Column3").Value = other(2)
+            Next
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(m) m.EndsWith("|The Additional Information has been saved successfully."))
+            frm.Close()
+            Dim reopened As New Frmregdir
+            reopened.SendOption()
+            Open(reopened)
+            Field(Of ComboBox)(reopened, "CmbdirName").SelectedIndex = 0
+            Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director"},
+                         Field(Of DataGridView)(reopened, "grd_InterestDetails").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CIN").Value & "|" & r.Cells("Column1").Value & "|" & r.Cells("Column3").Value))
         End Sub
 
         <Fact>
