@@ -53,8 +53,16 @@ Namespace CompanyPeople
         Public Sub DirectorDetailsListTheDirectorsAndTheDetailsSavedComeBack()
             Query("insert into DesignationMas (Designation) values ('Managing Director')")
             Query("insert into DesignationMas (Designation) values ('Company Secretary')")
-            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
-            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Asha', 'Rao', 2)")
+            ' The directors saved at the director master, each with the designation chosen there.
+            Dim master As New Frm_DirectorMas
+            master.Sendoption()
+            Open(master)
+            For Each d In {({"Ravi", "Sharma"}), ({"Asha", "Rao"})}
+                Field(Of Control)(master, "txt_DFirstName").Text = d(0)
+                Field(Of Control)(master, "txt_DeclarationLstName").Text = d(1)
+                Field(Of ComboBox)(master, "cmb_Title").SelectedIndex = If(d(0) = "Ravi", 0, 1)
+                Field(Of Button)(master, "Btngenerate").PerformClick()
+            Next
             Dim frm As New frmdtsdirector
             frm.sendoption()
             Open(frm)
