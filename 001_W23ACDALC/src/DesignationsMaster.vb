@@ -275,6 +275,9 @@ Public Class DesignationsMaster : Implements IDisposable
                 ' Only the "*" and table pair is added, with no where clause, so unlike
                 ' GetDesigData this list includes soft-deleted rows.
                 ColumnList.Add(DatabaseSetup.TranMasTable)
+                ' The same designations as the director list's designation column reads them.
+                whereTableList.Add("*")
+                ColumnList.Add("DesignatationAuthorisedSignatures")
                 ObjCmd.CommandType = CommandType.Text
                 OutdataSet = objcon.GetDataSet(ObjCmd, whereTableList, ColumnList)
 

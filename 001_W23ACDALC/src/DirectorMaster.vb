@@ -289,6 +289,9 @@ Public Class DirectorMaster
                 ' The directors under the names the additional-details screen lists.
                 i = arr_key.Add("*")
                 i = arr_value.Add("Directorsdetail")
+                ' Under the name the director list (FrmDirectorList) finds a signatory on file by.
+                i = arr_key.Add("*")
+                i = arr_value.Add("DirectorList")
                 cmdSelect.CommandType = CommandType.Text
                 ' Loads every director into a single table named DirectorMast.
                 ds = objConnect.GetDataSet(cmdSelect, arr_key, arr_value)

@@ -46,7 +46,7 @@ Public Class FrmDirectorList
     End Sub
 
     Private Sub txt_CIN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Verify.Click
-        If txt_CIN.Text.Trim.Length = 0 Then
+        If txt_CIN.Text.Trim.Length > 0 Then
 
             gdv_DirList.Rows.Clear()
 

@@ -5163,6 +5163,10 @@ CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstNam
 CREATE VIEW [DESIGNATION] AS SELECT Id AS DesignationID, Designation FROM DesignationMas;
 CREATE VIEW [DIRSUMMARY] AS SELECT Id AS fldAutoId, MasteId AS fldFdrVersion, Years AS years, Month AS mondate, PreviousAdd AS prervneaddtion, EqtNumSh AS propram, EqtAmtSh AS salamt, PreNumSh AS accused, FlagC1 AS categorytype, FlagC2 AS detnoproject, FlagN1 AS fldAmendceasedYN FROM Tbl_DirPsntAdd;
 CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, 'Director') AS DirectorType FROM DirectorMast d LEFT JOIN DesignationMas g ON g.Id = d.DesignationID;
+-- The directors on file and the designations under the names the director list (FrmDirectorList) reads: a
+-- signatory is on file by DIN, else PAN; a designation's code is its name, its id "ID" and the master's Id.
+CREATE VIEW [DirectorList] AS SELECT *, IFNULL(NULLIF(DIN, ''), PAN) AS DIN_DPIN_PAN FROM DirectorMast;
+CREATE VIEW [DesignatationAuthorisedSignatures] AS SELECT 'ID' || Id AS DesignationId, Designation AS Designation_Code FROM DesignationMas;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.
 CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];

@@ -38,15 +38,88 @@ Namespace CompanyPeople
             Assert.Equal({"Ravi", "Asha"}, Field(Of ListView)(reopened, "lvwDetails").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
         End Sub
 
+        ' The MCA portal on this machine (the McaHost setting): the captcha image, the company's signatories
+        ' by CIN (a director by DIN, a secretary by PAN) and an empty page for any other request.
+        Private ReadOnly m_McaRequests As New List(Of String)
+        Private Sub StartMcaHost()
+            Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port
+            probe.Stop()
+            Dim host As New Global.System.Net.HttpListener
+            host.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            host.Start()
+            Dim captcha As Byte()
+            Using png As New IO.MemoryStream, bmp As New Drawing.Bitmap(60, 20)
+                bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
+                captcha = png.ToArray()
+            End Using
+            Dim signatories As Byte() = Text.Encoding.ASCII.GetBytes("<html><table id=""tableSearchResultsByCin""><tr><td>DIN/PAN</td><td>Name</td></tr>" &
+                "<tr><td>01234567</td><td>RAVI SHARMA</td><td>1 MAIN ROAD, MUMBAI, 400050, MAHARASHTRA, INDIA</td><td>Managing Director</td><td>04/01/2020</td><td>Yes</td><td>03/31/2026</td></tr>" &
+                "<tr><td>ABCDE1234F</td><td>ASHA RAO</td><td>2 PARK STREET, PUNE, 411001, MAHARASHTRA, INDIA</td><td>Secretary</td><td>04/01/2021</td><td>No</td><td>-</td></tr></table></html>")
+            Dim server As New Threading.Thread(Sub()
+                                                   Try
+                                                       Do
+                                                           Dim ctx = host.GetContext()
+                                                           m_McaRequests.Add(ctx.Request.Url.AbsolutePath & "?" & New IO.StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           Dim body As Byte() = If(ctx.Request.Url.AbsolutePath.Contains("captcha"), captcha, If(ctx.Request.Url.AbsolutePath.Contains("searchByCin"), signatories, Text.Encoding.ASCII.GetBytes("<html></html>")))
+                                                           ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                                           ctx.Response.Close()
+                                                       Loop
+                                                   Catch ex As Exception
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
+        End Sub
+
         <Fact>
-        Public Sub DirectorListOpensWithTheCompanysCin()
+        Public Sub DirectorListFetchesTheCompanysSignatoriesAndSavesTheTickedOnes()
             Query("update tblCompanyMaster set CompanyCIN = 'U12345MH2020PTC123456'")
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
+            StartMcaHost()
+            ' The captcha is typed and verified; closing the captcha window is confirmed.
+            Answer = DialogResult.Yes
+            OnDialog = Function(f)
+                           If Not TypeOf f Is frm_Captcha_New OrElse Not f.Visible OrElse Field(Of Control)(f, "Txt_Captch").Text <> "" Then Return False
+                           Field(Of Control)(f, "Txt_Captch").Text = "AB12CD"
+                           ' Pressed once this tick is over: its confirmation is a further dialog.
+                           f.BeginInvoke(New Action(AddressOf Field(Of Button)(f, "Btn_VerifyImage").PerformClick))
+                           Return True
+                       End Function
             Dim main As New MdiMain
             UnderTest.Add(main)
-            Invoke(main, "DirectorSpecificToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-            Dim list = main.MdiChildren.OfType(Of FrmDirectorList)().Single()
-            UnderTest.Add(list)
-            Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
+            gg_MdiMain = main
+            main.Show()
+            For round As Integer = 1 To 2
+                Invoke(main, "DirectorSpecificToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                Dim list = main.MdiChildren.OfType(Of FrmDirectorList)().Single(Function(l) Not l.IsDisposed)
+                UnderTest.Add(list)
+                Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
+                AssertPlaced(Field(Of Control)(list, "btn_Verify"))
+                AssertPlaced(Field(Of Control)(list, "btn_Save"))
+                Field(Of Button)(list, "btn_Verify").PerformClick()
+                Dim grid = Field(Of DataGridView)(list, "gdv_DirList")
+                Assert.Equal({"01234567|RAVI SHARMA|Managing Director", "ABCDE1234F|ASHA RAO|Signatory Contact Designation"},
+                             grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(1).Value & "|" & CStr(r.Cells(2).Value).Replace("  ", " ") & "|" & r.Cells(4).Value))
+                If round = 2 Then
+                    ' Reopened, the signatory saved is shown as on file and can't be ticked again.
+                    Assert.Equal({True, False}, grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).ReadOnly))
+                    Exit For
+                End If
+                ' The secretary's designation must be chosen before the save.
+                Field(Of Button)(list, "btn_Save").PerformClick()
+                Assert.Contains(Shown, Function(m) m.Contains("Designation required against each selection row."))
+                grid.Rows(1).Cells(4).Value = "Company Secretary"
+                grid.Rows(0).Cells(0).Value = True
+                Field(Of Button)(list, "btn_Save").PerformClick()
+                Application.DoEvents()
+                Assert.Contains(Shown, Function(m) m.EndsWith("|Record Inserted Successfully."))
+                list.Close()
+            Next
+            Assert.Contains("/MCA21/searchByCin?companyID=U12345MH2020PTC123456&displayCaptcha=&userEnteredCaptcha=AB12CD&companyName=", m_McaRequests)
+            Assert.Equal({"01234567|RAVI|SHARMA|1"}, Query("select DIN, FName, LName, DesignationID from DirectorMast").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
 
         <Fact>
