@@ -767,7 +767,10 @@ CREATE TABLE [DesignerMas] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0,
-  [Position] TEXT COLLATE NOCASE
+  [Position] TEXT COLLATE NOCASE,
+  -- The variable's text as the resolution editor's list shows it and puts it into the document (frm_TempBookmark).
+  [Bookmark Name] TEXT GENERATED ALWAYS AS ([FDisplaytxt]),
+  [ColumnDisp] TEXT GENERATED ALWAYS AS ([FDisplaytxt])
 );
 
 CREATE TABLE [DetlSpecBnkNotes] (

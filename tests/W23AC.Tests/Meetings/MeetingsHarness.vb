@@ -17,6 +17,8 @@ Namespace Meetings
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Protected m_UnderTest As New List(Of Form)
         Protected m_Messages As New List(Of String)
+        ' Forms a screen opens that the test keeps open (not closed as dialogs).
+        Protected m_Keep As Func(Of Form, Boolean) = Function(f) False
 
         Public Sub New()
             m_Folder = Path.Combine(Path.GetTempPath(), "Meetings_" & Guid.NewGuid().ToString("N"))
@@ -42,7 +44,7 @@ Namespace Meetings
 
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) Then
+                If Not m_UnderTest.Contains(f) AndAlso Not m_Keep(f) Then
                     Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                     m_Messages.Add(f.GetType().Name & ": " & If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
                     Dim yes As Button = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK")

@@ -128,6 +128,8 @@ Namespace Meetings
 
         <Fact>
         Public Sub ResolutionMasterSavesUnderItsTypeRefusesDuplicateUpdatesAndDeletes()
+            ' A saved resolution opens in the editor (a bookmark list and the document beside it).
+            m_Keep = Function(k) TypeOf k Is frm_TempBookmark OrElse TypeOf k Is frm_Panelmain
             Dim host = Shown(New frmWrdAutomation)
             host.SendOption(0)
             Dim t = Shown(New frm_Resolutiontype)
@@ -160,6 +162,34 @@ Namespace Meetings
             list = Field(Of ListView)(f, "lvw_ResMaster")
             Assert.Equal({"Appoint director"}, Texts(list, 0))
             Assert.Equal({"Appoint auditor"}, Texts(list, 2))
+            ' The resolution's document opens in the editor beside the company's variables; one is
+            ' put into it and the document saved with the resolution.
+            Dim v = Shown(New frm_variableMaster)
+            v.SendOption()
+            Field(Of TextBox)(v, "txt_name").Text = "Director Name"
+            Field(Of Button)(v, "btn_save").PerformClick()
+            IO.Directory.CreateDirectory(Application.StartupPath & "\TempCon")
+            ' The editors the saves opened are closed first (each brings the master back, closed here).
+            For Each opened In Application.OpenForms.OfType(Of frm_TempBookmark)().ToList()
+                opened.Close()
+            Next
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_editDoc").PerformClick()
+            Dim editor = Application.OpenForms.OfType(Of frm_TempBookmark)().Single(Function(e) e.Visible)
+            m_UnderTest.Add(editor)
+            Dim vars = Field(Of ListView)(editor, "lvw_Diclist")
+            Assert.Equal({"#Director Name#"}, Texts(vars, 0))
+            vars.Items(0).Selected = True
+            Run(editor, "lvw_Diclist_KeyDown", vars, New KeyEventArgs(Keys.Enter))
+            Field(Of Button)(editor, "btn_Save").PerformClick()
+            Assert.Contains(m_Messages, Function(m) m.EndsWith("Congratulations, resolution master updated successfully."))
+            Dim saved = New W23ACBLL.WordUtility_BLL().GetResolutionMasById(CInt(Texts(list, 1)(0))).Tables("ResolutionMas").Rows(0)
+            Dim doc As String = IO.Path.Combine(m_Folder, "Resolution.doc")
+            IO.File.WriteAllBytes(doc, WebUtilCs.DataSetCodec.DecompressByte(CType(saved("ResData"), Byte())))
+            Assert.Contains("Director Name", New Microsoft.Office.Interop.Word.Application().Documents.Open(CObj(doc)).Content.Text)
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            list = Field(Of ListView)(f, "lvw_ResMaster")
             list.Items(0).Selected = True
             Field(Of Button)(f, "btn_Delete").PerformClick()
             Assert.Empty(list.Items)
