@@ -39,7 +39,7 @@ Public Class Agreement
         For elenum = 0 To Curdir.Length - 1
             ' Example: "<startup>\Files\Jan.bkp" becomes "Jan". Replace removes every ".bkp" in
             ' the name, so "a.bkp.bkp" also becomes "a".
-            tempval = Curdir(elenum).Replace(dirpath & "\", "")
+            tempval = Curdir(elenum).Substring(Curdir(elenum).LastIndexOfAny({"\"c, "/"c}) + 1)
             FileList.Add(tempval.Replace(".bkp", ""))
         Next
     End Sub

@@ -28,7 +28,7 @@ Public Class Deed
             ' For example, StartupPath + "\ORF\ABC.xml" becomes "ABC.xml", and the next line makes
             ' it "ABC". The ".xml" Replace is case-sensitive and removes every occurrence, so
             ' "A.XML" keeps its extension.
-            newStr = arr(i).Replace(tempStr.TrimEnd("\"c) + "\", "")
+            newStr = arr(i).Substring(arr(i).LastIndexOfAny({"\"c, "/"c}) + 1)
             Dim newstr2 As Integer = groupArray.Add(newStr.Replace(".xml", ""))
         Next
     End Sub

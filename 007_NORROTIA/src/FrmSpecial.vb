@@ -26,7 +26,7 @@ Public Class FrmSpecial
         Dim rsFiles() As String = System.IO.Directory.GetFiles(_fileName)
         lstcol = New ArrayList
         For fileIteration As Integer = 0 To rsFiles.Length - 1
-            returnText = rsFiles(fileIteration).Replace(_fileName & "\", "")
+            returnText = rsFiles(fileIteration).Substring(rsFiles(fileIteration).LastIndexOfAny({"\"c, "/"c}) + 1)
             Dim x As Int32 = lstcol.Add(returnText.Replace(".dll", ""))
         Next
     End Sub

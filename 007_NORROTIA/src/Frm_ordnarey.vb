@@ -31,7 +31,7 @@ Public Class Frm_ordnarey
         For i = 0 To filePaths.Length - 1
             ' Example: "...\TEMPLATES\Audit.docx" becomes "Audit.docx", then "Audit"; a file of
             ' any other type keeps its extension.
-            strfilename = filePaths(i).Replace(strimagepath & "\", "")
+            strfilename = filePaths(i).Substring(filePaths(i).LastIndexOfAny({"\"c, "/"c}) + 1)
             lstfilenames.Add(strfilename.Replace(".docx", ""))
         Next
     End Sub

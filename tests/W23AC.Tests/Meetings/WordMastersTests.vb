@@ -195,18 +195,29 @@ Namespace Meetings
             Assert.Empty(list.Items)
         End Sub
 
-        ' FrmSpecial, Frm_ordnarey, Deed and Agreement list these folders beside the exe and hand the
-        ' chosen file to Word.
+        ' FrmSpecial, Frm_ordnarey, Deed and Agreement list these folders beside the exe by file name and
+        ' hand the chosen file to Word.
         <Theory>
-        <InlineData("SPECIALS", "SPECIAL RESOLUTION")>
-        <InlineData("TEMPLATES", "ORDINARY RESOLUTION")>
-        <InlineData("ORF", "DEED")>
-        <InlineData("Files", "AGREEMENT")>
-        Public Sub DraftingFoldersShipADocumentWordOpens(ByVal folder As String, ByVal heading As String)
+        <InlineData("SPECIALS", "SPECIAL RESOLUTION", GetType(FrmSpecial), ".dll")>
+        <InlineData("TEMPLATES", "ORDINARY RESOLUTION", GetType(Frm_ordnarey), ".docx")>
+        <InlineData("ORF", "DEED", GetType(Deed), ".xml")>
+        <InlineData("Files", "AGREEMENT", GetType(Agreement), ".bkp")>
+        Public Sub DraftingFoldersListTheirDocumentsWhichWordOpens(ByVal folder As String, ByVal heading As String, ByVal screen As Type, ByVal ext As String)
             Dim files = IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
             Assert.Single(files)
             Dim word As New Microsoft.Office.Interop.Word.Application
             Assert.StartsWith(heading, word.Documents.Open(CObj(files(0))).Content.Text)
+            ' The folder as it ships beside the exe.
+            Dim shipped As String = IO.Path.Combine(Application.StartupPath, folder)
+            IO.Directory.CreateDirectory(shipped)
+            IO.File.Copy(files(0), IO.Path.Combine(shipped, IO.Path.GetFileName(files(0))), True)
+            Dim f = CType(Activator.CreateInstance(screen), Form)
+            Run(f, "sendoption")
+            Shown(f)
+            Dim name As String = Field(Of ListView)(f, "lvw_list").Items.Cast(Of ListViewItem)().Single().Text
+            Assert.Equal(IO.Path.GetFileNameWithoutExtension(files(0)), name)
+            ' The file the screen opens for the chosen name.
+            Assert.True(IO.File.Exists(Application.StartupPath & "\" & folder & "\" & name & ext))
         End Sub
     End Class
 End Namespace
