@@ -29,8 +29,10 @@ Partial Public Class ConClass
         Dim firstWord As String = lower.Split(New Char() {" "c, vbTab(0)}, 2)(0)
         Dim rest As String = If(q.Length > firstWord.Length, lower.Substring(firstWord.Length).TrimStart, "")
         If rest.StartsWith("where ") OrElse rest.StartsWith("order by ") Then Return "SELECT * FROM " & q
-        ' A bare condition on that table ("GroupName LIKE 'x'").
-        If System.Text.RegularExpressions.Regex.IsMatch(rest, "^(like |=|<|>|in ?\(|is |between |not )") Then Return "SELECT * FROM " & t & " WHERE " & q
+        ' A bare condition on that table ("GroupName LIKE 'x'"); qualified by another name ("Company_Info.company_id
+        ' LIKE '5%'" of BoardMeeting_Word_TB), the table goes by that name.
+        Dim asName As String = If(firstWord.Contains(".") AndAlso Not firstWord.StartsWith(t.ToLowerInvariant & "."), " AS " & q.Split("."c)(0), "")
+        If System.Text.RegularExpressions.Regex.IsMatch(rest, "^(like |=|<|>|in ?\(|is |between |not )") Then Return "SELECT * FROM " & t & asName & " WHERE " & q
         ' Written without spaces ("Id=12", CertificateMaster_DALC.GetDetail).
         If System.Text.RegularExpressions.Regex.IsMatch(lower, "^\w+(=|<|>)") Then Return "SELECT * FROM " & t & " WHERE " & q
         ' A bare key column, alone or joined with And, is a condition too (CHG_7_DALC.GetData's "Id And ...").

@@ -22,10 +22,12 @@ Public NotInheritable Class BoardMember_Entity
 End Class
 
 Public NotInheritable Class BoardMeeting_Entity
-    Public Const Const_tableName As String = "BoardMeeting"
+    ' The meetings come back under the name the board meeting list reads; a search is the screen's own
+    ' condition or query, completed on that name by the connection (a TableDirect command).
+    Public Const Const_tableName As String = "BoardMeeting_Word_TB"
     Public Const Const_Query As String = "Select * From BoardMeeting Where Id="
     Public Const Const_Query_meetingno As String = "Select * From BoardMeeting Order By MeetingNo"
-    Public Const Const_Query_Search As String = "Select * From BoardMeeting Where "
+    Public Const Const_Query_Search As String = ""
     Public Const Const_QueryBoard As String = "Select * From BoardMeeting Where "
     Public Const Const_DeleteQuery As String = "Delete From BoardMeeting Where Id="
 End Class

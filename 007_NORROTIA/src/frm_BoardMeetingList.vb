@@ -69,19 +69,19 @@ Public Class frm_BoardMeetingList
         Dim count As Integer
 
         count = 0
-        ' For p_Id = 5 the filter becomes "CompanyCode = '5'", the company the meetings are kept
-        ' under.
-        StartLetter = "CompanyCode = '"
+        ' For p_Id = 5 the filter becomes "Company_Info.company_id LIKE  '5%'", a prefix match on
+        ' the id text.
+        StartLetter = "Company_Info.company_id LIKE  '"
         ValueSearch = StartLetter & CStr(p_Id)
-        ValueSearch = ValueSearch & "'"
+        ValueSearch = ValueSearch & "%'"
         Ds = objBankMaster.GetDb_Data_ForSearch(ValueSearch, _wtelException, p_Userlogin)
         Dim UserItem As ListViewItem
         ' A null result or a missing BoardMeeting_Word_TB table leaves the list empty with Delete
         ' disabled.
         If Ds Is Nothing Then Exit Sub
-        If Ds.Tables("BoardMeeting") Is Nothing Then Exit Sub
+        If Ds.Tables("BoardMeeting_Word_TB") Is Nothing Then Exit Sub
 
-        For Each R As DataRow In Ds.Tables("BoardMeeting").Rows
+        For Each R As DataRow In Ds.Tables("BoardMeeting_Word_TB").Rows
             UserItem = lvw_BoardMasterList.Items.Add(CStr(count))
 
             ' A non-positive date still adds an empty cell so later cells keep their positions;
@@ -110,7 +110,7 @@ Public Class frm_BoardMeetingList
                 UserItem.SubItems.Add("")
             End If
             UserItem.SubItems.Add(CF.getDb(R("BoardMeeting_Place")))
-            UserItem.SubItems.Add(CF.getDb(R("Id")))
+            UserItem.SubItems.Add(CF.getDb(R("BoardMeeting_ID")))
 
             count = count + 1
 

@@ -27,7 +27,7 @@ Partial Class frm_ExportList
         Public Const CDT_Date As String = "BoardMeeting_Date"
         Public Const CDT_Meet_ID As String = "Id"
         Public Const CDT_Place As String = "BoardMeeting_Place"
-        Public Const CDT_Table As String = "BoardMeeting"
+        Public Const CDT_Table As String = "BoardMeeting_Word_TB"
         Public Const CDT_Time As String = "BoardMeeting_Time"
     End Class
 End Class

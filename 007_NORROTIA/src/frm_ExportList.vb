@@ -38,7 +38,7 @@ Public Class frm_ExportList
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the list from scratch, newest Id first, with columns for row number, date, time,
+    ''' Rebuilds the list from scratch, newest idDoc first, with columns for row number, date, time,
     ''' place and a zero-width MeetId column at subitem index 4. Delete is disabled until a row is
     ''' clicked again.
     ''' </summary>
@@ -53,9 +53,9 @@ Public Class frm_ExportList
         vBLL_BoardMeeting_Word = New W23ACBLL.BoardMeeting_Word_BLL
         vError = BrasatiaException.BrasatiaException.getNewObject
 
-        vSql = "CompanyCode = " & vMeet
+        vSql = "SELECT * FROM BOARD_MEETING_WORD WHERE CompanyCode = " & vMeet
 
-        vDS_BM = vBLL_BoardMeeting_Word.GetDb_Data_ForSearch(vSql & "  order by Id desc ", vError, Login.Server)
+        vDS_BM = vBLL_BoardMeeting_Word.GetDb_Data_ForSearch(vSql & "  order by idDoc desc ", vError, Login.Server)
 
 
         If Not vDS_BM Is Nothing Then

@@ -421,11 +421,6 @@ CREATE TABLE [Board_Master] (
   [IsActive] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [BOARD_MEETING_WORD] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompanyCode] TEXT COLLATE NOCASE
-);
-
 CREATE TABLE [BoardMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [AGM_Date] DATETIME,
@@ -5132,6 +5127,10 @@ CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Date] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;
+-- The meetings under the names the board meeting list (BoardMeeting_Word_TB: the company as company_id, the
+-- meeting as BoardMeeting_ID) and the export list (BOARD_MEETING_WORD, the meeting as idDoc) read.
+CREATE VIEW [BoardMeeting_Word_TB] AS SELECT *, [CompanyCode] AS [company_id], [Id] AS [BoardMeeting_ID] FROM [BoardMeeting];
+CREATE VIEW [BOARD_MEETING_WORD] AS SELECT *, [Id] AS [idDoc] FROM [BoardMeeting];
 -- Registers
 -- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
 -- and the total as totalnominalvalue.
