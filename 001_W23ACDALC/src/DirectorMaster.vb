@@ -289,6 +289,7 @@ Public Class DirectorMaster
                 ' The directors under the names the additional-details screen lists.
                 i = arr_key.Add("*")
                 i = arr_value.Add("Directorsdetail")
+                ' Under the name the director list (FrmDirectorList) finds a signatory on file by.
                 i = arr_key.Add("*")
                 i = arr_value.Add("DirectorList")
                 cmdSelect.CommandType = CommandType.Text

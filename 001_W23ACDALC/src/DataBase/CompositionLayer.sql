@@ -424,11 +424,6 @@ CREATE TABLE [Board_Master] (
   [IsActive] TEXT COLLATE NOCASE
 );
 
-CREATE TABLE [BOARD_MEETING_WORD] (
-  [id] INTEGER PRIMARY KEY AUTOINCREMENT,
-  [CompanyCode] TEXT COLLATE NOCASE
-);
-
 CREATE TABLE [BoardMaster] (
   [Id] INTEGER PRIMARY KEY AUTOINCREMENT,
   [AGM_Date] DATETIME,
@@ -770,7 +765,10 @@ CREATE TABLE [DesignerMas] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0,
-  [Position] TEXT COLLATE NOCASE
+  [Position] TEXT COLLATE NOCASE,
+  -- The variable's text as the resolution editor's list shows it and puts it into the document (frm_TempBookmark).
+  [Bookmark Name] TEXT GENERATED ALWAYS AS ([FDisplaytxt]),
+  [ColumnDisp] TEXT GENERATED ALWAYS AS ([FDisplaytxt])
 );
 
 CREATE TABLE [DetlSpecBnkNotes] (
@@ -3710,7 +3708,8 @@ CREATE TABLE [Tbl_DirothInformation] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0,
-  [SubscriberMasterId] INT DEFAULT 0
+  -- The director the rows belong to: the register of directors saves it as MasteId and reads and deletes by this name.
+  [SubscriberMasterId] INT GENERATED ALWAYS AS ([MasteId])
 );
 
 CREATE TABLE [Tbl_DirPsntAdd] (
@@ -5130,6 +5129,10 @@ CREATE VIEW [tbl_Directors] AS SELECT *, [ID] AS [cnt] FROM [DirectorMast];
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Date] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Time] INT DEFAULT 0;
 ALTER TABLE [BoardMeeting] ADD COLUMN [BoardMeeting_Place] TEXT COLLATE NOCASE;
+-- The meetings under the names the board meeting list (BoardMeeting_Word_TB: the company as company_id, the
+-- meeting as BoardMeeting_ID) and the export list (BOARD_MEETING_WORD, the meeting as idDoc) read.
+CREATE VIEW [BoardMeeting_Word_TB] AS SELECT *, [CompanyCode] AS [company_id], [Id] AS [BoardMeeting_ID] FROM [BoardMeeting];
+CREATE VIEW [BOARD_MEETING_WORD] AS SELECT *, [Id] AS [idDoc] FROM [BoardMeeting];
 -- Registers
 -- The share-class list reads AuthCapitalMaster as Captialmaster, the class name as txt_captial_master
 -- and the total as totalnominalvalue; the application chooser looks a class up as idAuthCapital,
@@ -5170,6 +5173,11 @@ CREATE VIEW [DirMaster] AS SELECT ID AS Id, ID AS DirMasterId, FName AS FirstNam
 CREATE VIEW [DESIGNATION] AS SELECT Id AS DesignationID, Designation FROM DesignationMas;
 CREATE VIEW [DIRSUMMARY] AS SELECT Id AS fldAutoId, MasteId AS fldFdrVersion, Years AS years, Month AS mondate, PreviousAdd AS prervneaddtion, EqtNumSh AS propram, EqtAmtSh AS salamt, PreNumSh AS accused, FlagC1 AS categorytype, FlagC2 AS detnoproject, FlagN1 AS fldAmendceasedYN FROM Tbl_DirPsntAdd;
 CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, 'Director') AS DirectorType FROM DirectorMast d LEFT JOIN DesignationMas g ON g.Id = d.DesignationID;
+-- The directors on file and the designations under the names the director list (FrmDirectorList) reads: a
+-- signatory is on file by DIN, else PAN; a designation's code is its name, its id "ID" and the master's Id.
+-- The MGT-7 import (ClsImportNewMGT7) finds a director again by DirectorId and PANNO.
+CREATE VIEW [DirectorList] AS SELECT *, IFNULL(NULLIF(DIN, ''), PAN) AS DIN_DPIN_PAN, ID AS DirectorId, PAN AS PANNO FROM DirectorMast;
+CREATE VIEW [DesignatationAuthorisedSignatures] AS SELECT 'ID' || Id AS DesignationId, Designation AS Designation_Code FROM DesignationMas;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.
 CREATE VIEW [COMPREGISTER] AS SELECT [id] AS [CompId] FROM [comaster];
@@ -5507,9 +5515,6 @@ CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [audito
 CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMast];
 CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
 CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];
--- h44
--- The directors as the MGT-7 import (ClsImportNewMGT7) finds them again by PAN and by name.
-CREATE VIEW [DirectorList] AS SELECT ID AS DirectorId, PAN AS PANNO, FName, MName, LName FROM DirectorMast;
 -- h53
 -- The DPT-3 XML layout that cls_GenerateXML_FormDPT3 walks in table order (read as XMLStructureMas_DPT3):
 -- Children 0 opens the element ElementName, 1 closes it, 2 writes it with DataType 1: the value saved on the

@@ -9,38 +9,133 @@ Namespace CompanyPeople
 
         <Fact>
         Public Sub DirectorSavedAtTheDirectorMasterIsStoredAndListed()
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
             Dim frm As New Frm_DirectorMas
             frm.Sendoption()
             Open(frm)
-            Field(Of Control)(frm, "wct_Din").Text = "01234567"
-            Field(Of Control)(frm, "txt_DFirstName").Text = "Ravi"
-            Field(Of Control)(frm, "txt_DeclarationLstName").Text = "Sharma"
-            Field(Of Control)(frm, "txt_Pan").Text = "ABCDE1234F"
-            Field(Of Button)(frm, "Btngenerate").PerformClick()
-            Dim row = Query("select DIN, FName, LName, PAN from DirectorMast").Rows.Cast(Of DataRow)().Single()
-            Assert.Equal({"01234567", "Ravi", "Sharma", "ABCDE1234F"}, row.ItemArray.Select(Function(v) CStr(v)))
-            Assert.Equal("Ravi", Member(Of ListView)(frm, "lvwDetails").Items(0).SubItems(3).Text)
+            For Each name As String In {"wct_Din", "txt_DFirstName", "txt_DeclarationLstName", "txt_Pan", "cmb_Title", "DtpDtResignation", "Btngenerate"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            ' Two directors saved one after the other on the same screen; the second one resigned.
+            For Each d In {({"01234567", "Ravi", "Sharma", "ABCDE1234F"}), ({"07654321", "Asha", "Rao", "PQRST6789K"})}
+                Field(Of Control)(frm, "wct_Din").Text = d(0)
+                Field(Of Control)(frm, "txt_DFirstName").Text = d(1)
+                Field(Of Control)(frm, "txt_DeclarationLstName").Text = d(2)
+                Field(Of Control)(frm, "txt_Pan").Text = d(3)
+                Field(Of ComboBox)(frm, "cmb_Title").SelectedIndex = If(d(1) = "Ravi", 0, 1)
+                Field(Of DateTimePicker)(frm, "DtpDtResignation").Checked = d(1) = "Asha"
+                Field(Of Button)(frm, "Btngenerate").PerformClick()
+            Next
+            Assert.Equal({"01234567|Ravi|Sharma|ABCDE1234F|1|0", "07654321|Asha|Rao|PQRST6789K|2|" & Date.Now.ToString("yyyyMMdd")},
+                         Query("select DIN, FName, LName, PAN, DesignationID, DateResignation from DirectorMast").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
             Application.DoEvents()
-            Assert.Contains(Shown, Function(s) s.EndsWith("|Director details saved successfully."))
+            Assert.Equal(2, Shown.Where(Function(s) s.EndsWith("|Director details saved successfully.")).Count)
+            ' Reopened, the screen lists the saved directors.
+            Dim reopened As New Frm_DirectorMas
+            reopened.Sendoption()
+            Open(reopened)
+            Assert.Equal({"Ravi", "Asha"}, Field(Of ListView)(reopened, "lvwDetails").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
+        End Sub
+
+        ' The MCA portal on this machine (the McaHost setting): the captcha image, the company's signatories
+        ' by CIN (a director by DIN, a secretary by PAN) and an empty page for any other request.
+        Private ReadOnly m_McaRequests As New List(Of String)
+        Private Sub StartMcaHost()
+            Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port As Integer = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port
+            probe.Stop()
+            Dim host As New Global.System.Net.HttpListener
+            host.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            host.Start()
+            Dim captcha As Byte()
+            Using png As New IO.MemoryStream, bmp As New Drawing.Bitmap(60, 20)
+                bmp.Save(png, Drawing.Imaging.ImageFormat.Png)
+                captcha = png.ToArray()
+            End Using
+            Dim signatories As Byte() = Text.Encoding.ASCII.GetBytes("<html><table id=""tableSearchResultsByCin""><tr><td>DIN/PAN</td><td>Name</td></tr>" &
+                "<tr><td>01234567</td><td>RAVI SHARMA</td><td>1 MAIN ROAD, MUMBAI, 400050, MAHARASHTRA, INDIA</td><td>Managing Director</td><td>04/01/2020</td><td>Yes</td><td>03/31/2026</td></tr>" &
+                "<tr><td>ABCDE1234F</td><td>ASHA RAO</td><td>2 PARK STREET, PUNE, 411001, MAHARASHTRA, INDIA</td><td>Secretary</td><td>04/01/2021</td><td>No</td><td>-</td></tr></table></html>")
+            Dim server As New Threading.Thread(Sub()
+                                                   Try
+                                                       Do
+                                                           Dim ctx = host.GetContext()
+                                                           m_McaRequests.Add(ctx.Request.Url.AbsolutePath & "?" & New IO.StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           Dim body As Byte() = If(ctx.Request.Url.AbsolutePath.Contains("captcha"), captcha, If(ctx.Request.Url.AbsolutePath.Contains("searchByCin"), signatories, Text.Encoding.ASCII.GetBytes("<html></html>")))
+                                                           ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                                           ctx.Response.Close()
+                                                       Loop
+                                                   Catch ex As Exception
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
         End Sub
 
         <Fact>
-        Public Sub DirectorListOpensWithTheCompanysCin()
+        Public Sub DirectorListFetchesTheCompanysSignatoriesAndSavesTheTickedOnes()
             Query("update tblCompanyMaster set CompanyCIN = 'U12345MH2020PTC123456'")
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Query("insert into DesignationMas (Designation) values ('Company Secretary')")
+            StartMcaHost()
+            ' The captcha is typed and verified; closing the captcha window is confirmed.
+            Answer = DialogResult.Yes
+            OnDialog = Function(f)
+                           If Not TypeOf f Is frm_Captcha_New OrElse Not f.Visible OrElse Field(Of Control)(f, "Txt_Captch").Text <> "" Then Return False
+                           Field(Of Control)(f, "Txt_Captch").Text = "AB12CD"
+                           ' Pressed once this tick is over: its confirmation is a further dialog.
+                           f.BeginInvoke(New Action(AddressOf Field(Of Button)(f, "Btn_VerifyImage").PerformClick))
+                           Return True
+                       End Function
             Dim main As New MdiMain
             UnderTest.Add(main)
-            Invoke(main, "DirectorSpecificToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-            Dim list = main.MdiChildren.OfType(Of FrmDirectorList)().Single()
-            UnderTest.Add(list)
-            Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
+            gg_MdiMain = main
+            main.Show()
+            For round As Integer = 1 To 2
+                Invoke(main, "DirectorSpecificToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                Dim list = main.MdiChildren.OfType(Of FrmDirectorList)().Single(Function(l) Not l.IsDisposed)
+                UnderTest.Add(list)
+                Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(list, "txt_CIN").Text)
+                AssertPlaced(Field(Of Control)(list, "btn_Verify"))
+                AssertPlaced(Field(Of Control)(list, "btn_Save"))
+                Field(Of Button)(list, "btn_Verify").PerformClick()
+                Dim grid = Field(Of DataGridView)(list, "gdv_DirList")
+                Assert.Equal({"01234567|RAVI SHARMA|Managing Director", "ABCDE1234F|ASHA RAO|Signatory Contact Designation"},
+                             grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(1).Value & "|" & CStr(r.Cells(2).Value).Replace("  ", " ") & "|" & r.Cells(4).Value))
+                If round = 2 Then
+                    ' Reopened, the signatory saved is shown as on file and can't be ticked again.
+                    Assert.Equal({True, False}, grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).ReadOnly))
+                    Exit For
+                End If
+                ' The secretary's designation must be chosen before the save.
+                Field(Of Button)(list, "btn_Save").PerformClick()
+                Assert.Contains(Shown, Function(m) m.Contains("Designation required against each selection row."))
+                grid.Rows(1).Cells(4).Value = "Company Secretary"
+                grid.Rows(0).Cells(0).Value = True
+                Field(Of Button)(list, "btn_Save").PerformClick()
+                Application.DoEvents()
+                Assert.Contains(Shown, Function(m) m.EndsWith("|Record Inserted Successfully."))
+                list.Close()
+            Next
+            Assert.Contains("/MCA21/searchByCin?companyID=U12345MH2020PTC123456&displayCaptcha=&userEnteredCaptcha=AB12CD&companyName=", m_McaRequests)
+            Assert.Equal({"01234567|RAVI|SHARMA|1"}, Query("select DIN, FName, LName, DesignationID from DirectorMast").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
         End Sub
 
         <Fact>
         Public Sub DirectorDetailsListTheDirectorsAndTheDetailsSavedComeBack()
             Query("insert into DesignationMas (Designation) values ('Managing Director')")
             Query("insert into DesignationMas (Designation) values ('Company Secretary')")
-            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Ravi', 'Sharma', 1)")
-            Query("insert into DirectorMast (FName, LName, DesignationID) values ('Asha', 'Rao', 2)")
+            ' The directors saved at the director master, each with the designation chosen there.
+            Dim master As New Frm_DirectorMas
+            master.Sendoption()
+            Open(master)
+            For Each d In {({"Ravi", "Sharma"}), ({"Asha", "Rao"})}
+                Field(Of Control)(master, "txt_DFirstName").Text = d(0)
+                Field(Of Control)(master, "txt_DeclarationLstName").Text = d(1)
+                Field(Of ComboBox)(master, "cmb_Title").SelectedIndex = If(d(0) = "Ravi", 0, 1)
+                Field(Of Button)(master, "Btngenerate").PerformClick()
+            Next
             Dim frm As New frmdtsdirector
             frm.sendoption()
             Open(frm)
@@ -176,6 +271,28 @@ Namespace CompanyPeople
             Open(frm)
             Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
             Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
+            ' The other directorships typed for the first director come back when he is chosen again.
+            For Each name As String In {"CmbdirName", "grd_InterestDetails", "btn_save"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 0
+            Dim grid = Field(Of DataGridView)(frm, "grd_InterestDetails")
+            For Each other In {({"U11111MH2001PTC111111", "Beta Private Limited", "Director"}), ({"U22222MH2002PTC222222", "Gamma Private Limited", "Managing Director"})}
+                Dim r = grid.Rows(grid.Rows.Add())
+                r.Cells("CIN").Value = other(0)
+                r.Cells("Column1").Value = other(1)
+                r.Cells("Column3").Value = other(2)
+            Next
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(m) m.EndsWith("|The Additional Information has been saved successfully."))
+            frm.Close()
+            Dim reopened As New Frmregdir
+            reopened.SendOption()
+            Open(reopened)
+            Field(Of ComboBox)(reopened, "CmbdirName").SelectedIndex = 0
+            Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director"},
+                         Field(Of DataGridView)(reopened, "grd_InterestDetails").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CIN").Value & "|" & r.Cells("Column1").Value & "|" & r.Cells("Column3").Value))
         End Sub
 
         <Fact>
@@ -183,6 +300,7 @@ Namespace CompanyPeople
             Dim frm As New Frm_AuditorMaster
             frm.Sendoption()
             Open(frm)
+            AssertPlaced(Member(Of Button)(frm, "btn_Apply"))
             Member(Of Button)(frm, "btn_Apply").PerformClick()
             Member(Of TextBox)(frm, "wtb_auditor_name").Text = "Mehta and Co"
             Member(Of Button)(frm, "btn_Apply").PerformClick()
