@@ -5176,7 +5176,7 @@ CREATE VIEW [DirectorStatus] AS SELECT d.ID AS StatusId, IFNULL(g.Designation, '
 -- The directors on file and the designations under the names the director list (FrmDirectorList) reads: a
 -- signatory is on file by DIN, else PAN; a designation's code is its name, its id "ID" and the master's Id.
 -- The MGT-7 import (ClsImportNewMGT7) finds a director again by DirectorId and PANNO.
-CREATE VIEW [DirectorList] AS SELECT *, IFNULL(NULLIF(DIN, ''), PAN) AS DIN_DPIN_PAN, ID AS DirectorId, PAN AS PANNO FROM DirectorMast;
+CREATE VIEW [DirectorList] AS SELECT ID AS DirectorId, PAN AS PANNO, FName, MName, LName, IFNULL(NULLIF(DIN, ''), PAN) AS DIN_DPIN_PAN FROM DirectorMast;
 CREATE VIEW [DesignatationAuthorisedSignatures] AS SELECT 'ID' || Id AS DesignationId, Designation AS Designation_Code FROM DesignationMas;
 -- Utilities
 -- The company register the repair pass walks: one row per company with its id.
