@@ -4,7 +4,7 @@ Partial Class Frm_genrateMGT7
     Private components As System.ComponentModel.IContainer
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, DataGridView1.MouseClick, DataGridView1.CellMouseClick, DataGridView1.DataError, DataGridView2.CellValueChanged, Udrow_WebTextBox4.KeyPress, BackgroundWorker2.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
@@ -2067,6 +2067,7 @@ Partial Class Frm_genrateMGT7
         '
         'Btn_save_validate
         '
+        Me.Btn_save_validate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Btn_save_validate.BackColor = System.Drawing.Color.Transparent
         Me.Btn_save_validate.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Btn_save_validate.Image = Global.NORROTIA.My.Resources.Resources.save
@@ -2136,6 +2137,7 @@ Partial Class Frm_genrateMGT7
         '
         'Button10
         '
+        Me.Button10.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Button10.BackColor = System.Drawing.Color.Transparent
         Me.Button10.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Button10.Image = Global.NORROTIA.My.Resources.Resources.Report
@@ -2173,6 +2175,7 @@ Partial Class Frm_genrateMGT7
         '
         'btn_back
         '
+        Me.btn_back.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.btn_back.BackColor = System.Drawing.Color.Transparent
         Me.btn_back.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_back.Image = Global.NORROTIA.My.Resources.Resources.left
@@ -2197,6 +2200,7 @@ Partial Class Frm_genrateMGT7
         '
         'Btn_Next_Tab
         '
+        Me.Btn_Next_Tab.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Btn_Next_Tab.BackColor = System.Drawing.Color.Transparent
         Me.Btn_Next_Tab.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Btn_Next_Tab.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -2373,6 +2377,7 @@ Partial Class Frm_genrateMGT7
         Me.cmd_Generate.Location = New System.Drawing.Point(370, 576)
         Me.cmd_Generate.Size = New System.Drawing.Size(140, 24)
         Me.cmd_Generate.Text = "Generate XML"
+        Me.cmd_Generate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.rad_cinNotAllocate = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.rad_cinNotAllocate)
         Me.rad_CinAllocate = New System.Windows.Forms.RadioButton()

@@ -248,6 +248,13 @@ Namespace XmlImport
             frm.Show()
             Pump()
             XmlJobsTests.AssertPlaced(Field(Of Button)(frm, "cmd_Generate"))
+            ' Made once, and in the maximised window still below the tab control that grows with it.
+            Dim gen = Field(Of Button)(frm, "cmd_Generate")
+            frm.WindowState = FormWindowState.Normal
+            frm.Size = New Drawing.Size(1280, 980)
+            Pump(300)
+            Assert.Single(frm.Controls.OfType(Of Button)().Where(Function(b) b.Text = gen.Text))
+            Assert.True(frm.ClientRectangle.Contains(gen.Bounds) AndAlso Not frm.Controls.Cast(Of Control)().TakeWhile(Function(c) c IsNot gen).Any(Function(c) c.Visible AndAlso c.Bounds.IntersectsWith(gen.Bounds)), gen.Bounds.ToString())
             Dim made = Written(Path.Combine(Application.StartupPath, "Layout"), "*.xml", Sub() Field(Of Button)(frm, "cmd_Generate").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
             Dim xml = Global.System.Xml.Linq.XDocument.Load(made(0)).Root
