@@ -137,16 +137,14 @@ Public Class Clsloan
                                     Continue For
                                 End If
                                 Dim val As Integer = 0
-                                ' val is the count after this row, so a label seen for the first
-                                ' time reads ds.Tables(0).Rows(1), and a second equal label reads
-                                ' Rows(2).
+                                ' val is the count before this row, so a label seen for the first
+                                ' time reads ds.Tables(0).Rows(0), and a second equal label reads
+                                ' Rows(1).
                                 If ht(collection(0)) IsNot Nothing Then
                                     val = CInt(ht(collection(0)))
                                     ht(collection(0)) = val + 1
-                                    val = CInt(ht(collection(0)))
                                 Else
                                     ht.Add(collection(0), 1)
-                                    val = CInt(ht(collection(0)))
                                 End If
                                 If collection(0).InnerText = "LIST" & mm.ToString() Then
                                     setnodetext(CType(collection(4), RtfTreeNode), listitemtext)
@@ -161,7 +159,7 @@ Public Class Clsloan
                                     ' "AB/2/X-C1".
                                     setnodetext(CType(collection(4), RtfTreeNode), (checknull(ds1.Tables("cust_note_details").Rows(0)("cust_no")) & "/" & checknull(ds1.Tables("cust_note_details").Rows(0)("year")) & "/" & checknull(ds1.Tables("cust_note_details").Rows(0)("customer_type")) & "-" & checknull(ds1.Tables("cust_note_details").Rows(0)("cust_code"))).ToString().ToUpper())
                                 ElseIf collection(0).InnerText = "Application_No1" Then
-                                    ' Writes val plus one, so a first sighting prints 2.
+                                    ' Writes val plus one, so a first sighting prints 1.
                                     setnodetext(CType(collection(4), RtfTreeNode), CStr(val + 1))
                                 ElseIf collection(0).InnerText = "Fin_year_rcv_Nocr" Then
                                     setnodetext(CType(collection(4), RtfTreeNode), CStr(ds.Tables(0).Rows(val)("Fin_year_rcv_Nocr")))

@@ -466,9 +466,10 @@ Public Class Form_MBP
 #Region "RowsAdded"
     ''' <summary>
     ''' Renumbers the No. column (cell 1) for every row, not just the added ones. For example,
-    ''' inserting a row at index 2 in a four-row grid gives numbers 1 to 5 in display order.
+    ''' inserting a row at index 2 in a four-row grid gives numbers 1 to 5 in display order. A row
+    ''' the user starts raises UserAddedRow, and under Mono no RowsAdded, so both renumber.
     ''' </summary>
-    Private Sub Grond1_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles grd__reg_FormCHG4.RowsAdded
+    Private Sub Grond1_RowsAdded(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd__reg_FormCHG4.RowsAdded, grd__reg_FormCHG4.UserAddedRow
         Dim cnar As Integer = 1
         For Each csv As DataGridViewRow In grd__reg_FormCHG4.Rows
             csv.Cells(1).Value = cnar

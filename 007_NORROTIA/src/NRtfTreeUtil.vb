@@ -16,6 +16,12 @@ Friend Class NRtfTreeUtil
         Public Overrides Function ToString() As String
             Return Text
         End Function
+        ''' <summary>The text, as the loan report reads a row's label.</summary>
+        Public ReadOnly Property InnerText As String
+            Get
+                Return Text
+            End Get
+        End Property
         ''' <summary>Cells with the same text are one key (Clschar counts rows by their first cell).</summary>
         Public Overrides Function Equals(ByVal obj As Object) As Boolean
             Dim other As RtfCell = TryCast(obj, RtfCell)
@@ -57,15 +63,16 @@ Friend Class NRtfTreeUtil
         Return cells
     End Function
 
-    ''' <summary>Writes text at the end of a cell, just before its \cell keyword.</summary>
-    Public Shared Sub InsertText(ByVal cell As Object, ByVal text As Object)
+    ''' <summary>Writes text at the end of a cell, just before its \cell keyword; gives the text node.</summary>
+    Public Shared Function InsertText(ByVal cell As Object, ByVal text As Object) As RtfTreeNode
         Dim c As RtfCell = TryCast(cell, RtfCell)
-        If c Is Nothing OrElse c.CellEnd.ParentNode Is Nothing Then Exit Sub
+        If c Is Nothing OrElse c.CellEnd.ParentNode Is Nothing Then Return Nothing
         Dim parent As RtfTreeNode = c.CellEnd.ParentNode
         Dim node As New RtfTreeNode(RtfNodeType.Text, If(text Is Nothing OrElse IsDBNull(text), "", text.ToString()))
         node.ParentNode = parent
         parent.ChildNodes.Insert(parent.ChildNodes.IndexOf(c.CellEnd), node)
-    End Sub
+        Return node
+    End Function
 
     ''' <summary>The row-start nodes (\trowd) of every row whose first cell reads key.</summary>
     Private Shared Function RowsWithKey(ByVal tree As RtfTree, ByVal key As String, ByVal inAnyCell As Boolean) As List(Of RtfTreeNode)

@@ -5551,3 +5551,10 @@ ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) V
 -- the period, SH-6 (Form_SH6_DALC.GetData: tDate) the options vested in it.
 ALTER TABLE [tbl_RegisterMBP_3] ADD COLUMN [symd] INT GENERATED ALWAYS AS ([DateInvestment]) VIRTUAL;
 ALTER TABLE [RegisterSH_6] ADD COLUMN [tDate] INT GENERATED ALWAYS AS ([Date_on_which_the_Option_Vested]) VIRTUAL;
+-- h54
+-- The loans register's printout (princhg, Clsloan) reads the register's columns under the loan report's names.
+ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [lon_loan_cons] TEXT GENERATED ALWAYS AS ([Nature_Tras]) VIRTUAL;
+ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [Fin_year_rcv_date] DOUBLE GENERATED ALWAYS AS ([Date_Mur]) VIRTUAL;
+ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [summof_rec_credit] TEXT GENERATED ALWAYS AS ([Person_Name]) VIRTUAL;
+ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [amo_tot_ofcredit] DOUBLE GENERATED ALWAYS AS ([Amount]) VIRTUAL;
+ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [amo_int_payable] DOUBLE GENERATED ALWAYS AS ([Rate]) VIRTUAL;

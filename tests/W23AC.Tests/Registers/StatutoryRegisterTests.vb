@@ -56,36 +56,55 @@ Namespace Registers
             Assert.Equal("F-7", CStr(grid.Rows(0).Cells(2).Value))
         End Sub
         <Fact>
-        Public Sub LoansRegisterSavesItsRowsButNotTheGridsEmptyNewRow()
-            Dim frm = Open(New Form_MBP)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
-            Dim grid = Field(Of DataGridView)(frm, "grd__reg_FormCHG4")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(2).Value = "Loan"
-            row.Cells(3).Value = New Date(2026, 6, 1)
-            row.Cells(4).Value = "XYZ Ltd"
-            row.Cells(6).Value = "250000"
-            Field(Of Button)(frm, "btn_save").PerformClick()
-            Pump()
-            Dim saved = Rows("SELECT * FROM " & New W23ACEntity.RegMBP().GetTableName())
-            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal("XYZ Ltd", CStr(grid.Rows(0).Cells(4).Value))
-        End Sub
-        <Fact>
-        Public Sub LoansRegisterDetailsOpensThePrintDialogWithItsButtonsInPlace()
-            ' MBP from its menu item; Details opens princhg, which loads the company's directors.
+        Public Sub LoansRegisterSavesTheTypedRowsAndDetailsPrintsThem()
+            ' MBP from its menu item: two loans typed and saved (not the grid's empty new row).
             Dim frm = Launch(Of Form_MBP)("MBPToolStripMenuItem")
+            Dim grid = Field(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            ' The screen lists the register once its loader has run.
+            Dim worker = Member(Of System.ComponentModel.BackgroundWorker)(frm, "BackgroundWorker1")
+            For i = 1 To 100
+                Pump()
+                If Not worker.IsBusy Then Exit For
+                Threading.Thread.Sleep(30)
+            Next
+            ' Mono binds a grid when its binding context is first read (the kind's combo editor reads it) and moves the current cell: bound first.
+            Dim bound = grid.BindingContext
+            TypeIn(grid, 0, 4, "XYZ Ltd")
+            TypeIn(grid, 0, 2, "Loan")
+            TypeIn(grid, 0, 3, New Date(2026, 6, 1).ToString("d"))
+            TypeIn(grid, 0, 6, "250000")
+            TypeIn(grid, 1, 4, "Orion Traders")
+            TypeIn(grid, 1, 2, "Guarantee")
+            TypeIn(grid, 1, 3, New Date(2026, 7, 15).ToString("d"))
+            Dim save = Field(Of Button)(frm, "btn_save")
+            Assert.True(Reachable(save))
+            save.PerformClick()
+            Pump()
+            Assert.True(2 = Rows("SELECT * FROM tbl_RegisterMBP").Rows.Count, String.Join(" | ", Messages))
+            ' Details opens princhg; with PDF chosen, Print writes the loan report of the saved rows to the file named.
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Template"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Template", "loan"), IO.Path.Combine(Application.StartupPath, "Template", "loan"), True)
+            Dim pdf = SaveAs("Loan_and_Advances", "loans.pdf")
             Dim details = Member(Of Button)(frm, "Button1")
             Assert.True(Reachable(details))
-            Dim placed As Boolean
+            Dim placed, pressed As Boolean
             Answers(GetType(princhg)) = Sub(f)
+                                            If pressed Then Return
+                                            pressed = True
                                             placed = Reachable(Member(Of Button)(f, "btn_print")) AndAlso Reachable(Member(Of Button)(f, "btnClose"))
-                                            Member(Of Button)(f, "btnClose").PerformClick()
+                                            Member(Of RadioButton)(f, "rbn_PDF").Checked = True
+                                            ' Pressed once this answer has returned, so the save dialog it opens is answered in turn.
+                                            f.BeginInvoke(Sub()
+                                                              Member(Of Button)(f, "btn_print").PerformClick()
+                                                              f.Close()
+                                                          End Sub)
                                         End Sub
             details.PerformClick()
-            Assert.True(placed, String.Join(" | ", Messages))
+            Assert.True(placed AndAlso IO.File.Exists(pdf), String.Join(" | ", Messages))
+            Dim printed = IO.File.ReadAllText(pdf)
+            For Each value In {"(Loan)", "(XYZ Ltd)", "(250000.00)", "(2)", "(Guarantee)", "(Orion Traders)"}
+                Assert.Contains(value, printed)
+            Next
         End Sub
         <Fact>
         Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
