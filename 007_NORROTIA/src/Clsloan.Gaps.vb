@@ -37,8 +37,12 @@ Partial Class Clsloan
         Return cells
     End Function
     Friend listitemtext As Object
-    Friend Function companyaddress(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' The company's registered office (its tblcmpmst row, as the ADT-1 print reads it), the parts
+    ' given joined by commas.
+    Friend Function companyaddress() As String
+        Dim rows = New W23ACBLL.FormADT1_BLL().GetPrintADT1(compid).Tables("tblcmpmst").Select("rocode=" & compid)
+        If rows.Length = 0 Then Return ""
+        Return String.Join(", ", (From c In {"add1", "add2", "add3", "city", "pin"} Let v = CStr(checknull(rows(0)(c))).Trim() Where v <> "" Select v))
     End Function
     ' dest becomes a separate copy of the filled tree (the one saved).
     Friend Sub unloadheader(ByRef dest As RtfTree, ByVal src As RtfTree)
