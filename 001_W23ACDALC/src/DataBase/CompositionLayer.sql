@@ -5302,7 +5302,6 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     WHEN 'Hghst_Trnovr_Pro_Srvc_Code' THEN g.[Hghst_Trnovr_Pro_Srvc_Code] WHEN 'Desc_Pro_Srvice' THEN g.[Desc_Pro_Srvice] ELSE IFNULL(g.[Trnovr_Hghst_Contributing_Pro_Srvc], 0) END AS TEXT) AS [FY_CUR]
   FROM [GenXML23ACA] g, (SELECT 'ProductCode' AS [GR_ID] UNION ALL SELECT 'Pro_Cat_Desc' UNION ALL SELECT 'Turnover_Pro_service_Cat' UNION ALL SELECT 'Hghst_Trnovr_Pro_Srvc_Code'
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
--- h32
 -- The Form 66 XML layout that cls_GenerateXMLForm66 walks in table order (read as XMLStructureMas_66):
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value saved on the Form 66
 -- screen (tblGeneralInfo) under the element name SchemeName, shown by WidthPattern (1 a number, 4 YES/NO, 5 a date).
@@ -5412,7 +5411,6 @@ INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNa
 -- date left unticked is saved empty and has none).
 CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]
   UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], NULLIF([Data], '') FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';
--- h33
 -- The Form 17 (CHG-4) XML layout that cls_GenerateXML_FormCHG4 walks in table order: ATTRIBUTE_ID 1 opens
 -- the element ATTRIBUTE_VAL, 2 closes it, 3 writes it with the value saved on the screen under the label
 -- name Form17VariableName (XBRL_ELEMENT_TYPE 1, read from Form17_CHG4; Form17VariableType 2 text, 4 date).
@@ -5455,7 +5453,6 @@ CREATE TRIGGER [TransofShare_tblApplicantTransaction_upd] AFTER UPDATE ON [Trans
     [ApplicationMasterIdTo] = NEW.[ApplicationMasterIdTo], [disnoTransfrm] = NEW.[disnoTransfrm], [disnoTransTo] = NEW.[disnoTransTo]
   WHERE [code] = NEW.[Id];
 END;
--- h36
 -- Form 3B's two figures for a company and year, under the names its launcher (frm3B_btn) reads from the
 -- MBP-1 master data: F2B_ZIP the total employees, F2B_JUR the employees' remuneration.
 CREATE TABLE [Comp_TEMP] (
@@ -5465,7 +5462,6 @@ CREATE TABLE [Comp_TEMP] (
   [F2B_ZIP] TEXT COLLATE NOCASE,
   [F2B_JUR] TEXT COLLATE NOCASE
 );
--- h31
 -- The auditors of an imported AOC-4 filing (AuditorMaster.InsertFilingDetails): each linked to its auditor
 -- master row, with its SRN, opinion flag, willingness, difficulty, engagement partner and audit software.
 CREATE TABLE [AuditorFilingDetail] ([Id] INTEGER PRIMARY KEY AUTOINCREMENT, [AuditorMasId] INT DEFAULT 0, [AuditorName] TEXT COLLATE NOCASE, [SRN] TEXT COLLATE NOCASE, [FlagAud] INT DEFAULT 0, [WillThisYear] TEXT COLLATE NOCASE, [DiffDesc] TEXT COLLATE NOCASE, [EngagementName] TEXT COLLATE NOCASE, [SoftwareName] TEXT COLLATE NOCASE, [FlagSoftware] TEXT COLLATE NOCASE, [FlagOpnEcn1] TEXT COLLATE NOCASE, [FlagOpnEcn2] TEXT COLLATE NOCASE, [DateOpnEcn1] INT DEFAULT 0);
@@ -5483,7 +5479,6 @@ CREATE VIEW [XMLAOC4Data] AS
     REPLACE(REPLACE(REPLACE(IFNULL(g.[Data], ''), '&', '&amp;'), '<', '&lt;'), '>', '&gt;'), NULL, 0, 0, g.[Fyear], g.[FlagC1]
   FROM [XMLAOC4Layout] l, [tblGeneralInfo] g WHERE l.[col_type] IS NULL AND IFNULL(g.[Elementname], '') <> ''
     AND g.[ID] = (SELECT MAX(h.[ID]) FROM [tblGeneralInfo] h WHERE h.[Elementname] = g.[Elementname] AND h.[Fyear] = g.[Fyear] AND IFNULL(h.[FlagC1], '') = IFNULL(g.[FlagC1], ''));
--- h39
 -- Add detail (fmAdddetail): its saved rows are read as tblPGroupMaster (group code 1023) by the share
 -- class (Category, also GroupId, which its delete goes by) and the holder's folio (xChbxId), the rows
 -- its save keeps in Trns_AdditionalDetails.
@@ -5492,7 +5487,6 @@ CREATE VIEW [tblPGroupMaster] AS SELECT *, 1023 AS [groupcode], [catId] AS [Grou
 CREATE TRIGGER [tblPGroupMaster_Delete] INSTEAD OF DELETE ON [tblPGroupMaster] BEGIN
   DELETE FROM [Trns_AdditionalDetails] WHERE [Id] = OLD.[Id];
 END;
--- h40
 -- Form 23AC XML (cls_Generatexml_Form23AC): the company's figures saved for a year, one row per element (the
 -- balance sheet and profit and loss imports' FinancialTag rows, the saved financial parameters): Glcm_CD and
 -- Cc_Glcm the element, Glcm_Year the year, CUValue the amount, Descr its account name, FrmType its source.
@@ -5515,7 +5509,6 @@ CREATE VIEW [Form23ACAuditStatus] AS SELECT [auditor_name] AS [Cc_Glcm], [audito
 CREATE VIEW [Form23ACDirectors] AS SELECT [DIN], [FName], [MName], [LName], [DesignationID] FROM [DirectorMast];
 CREATE VIEW [Form23ACGeneral] AS SELECT 'GeneralDetail' AS [KeyName], CASE WHEN EXISTS (SELECT 1 FROM [SubsidiaryComp]) THEN 1 ELSE 2 END AS [Value];
 CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr], [S_Section] AS [Section] FROM [SubsidiaryComp];
--- h53
 -- The DPT-3 XML layout that cls_GenerateXML_FormDPT3 walks in table order (read as XMLStructureMas_DPT3):
 -- Children 0 opens the element ElementName, 1 closes it, 2 writes it with DataType 1: the value saved on the
 -- screen under the item's key SchemeName in From_DPT3 (MasterNamespace), shown by WidthPattern (1 number,
@@ -5527,7 +5520,6 @@ INSERT INTO [MasterDetail_DPT3] ([ElementName], [Children], [DataType], [MasterN
     (28, 3), (29, 3), (30, 3), (33, 5), (34, 3), (35, 3), (36, 3), (37, 5), (38, 5), (39, 3), (40, 1), (41, 3), (44, 3))
   SELECT printf('DPT_%02d', Seq), '2', '1', 'From_DPT3', printf('DPT_%02d', Seq), Kind, Seq FROM c ORDER BY Seq;
 INSERT INTO [MasterDetail_DPT3] ([ElementName], [Children]) VALUES ('FormDPT3', '1');
--- h51
 -- Form 23 (MGT-14): GetData_FormMGT14_Gen first runs the saved query Form23 (the filings).
 CREATE VIEW [Form23] AS SELECT * FROM [tblForm23];
 -- Its XML layout (cls_GenerateXML_FormMGT14 walks it in table order after writing the opening iXBRL):
@@ -5548,15 +5540,12 @@ INSERT INTO [MasterDetail_MGT14] ([ElementName], [Children], [DataType], [Master
   ('DataInput18', '2', '1', 'tblForm23', 'DataInput18', '1', 11),
   ('FormMGT14', '1', NULL, NULL, NULL, NULL, 12),
   ('iXBRL', '1', NULL, NULL, NULL, NULL, 13);
--- h49
 -- Certificate of no INC (FormNoINC): its Fill helpers find a saved answer by its tag in a TAG column.
 ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) VIRTUAL;
--- h50
 -- The date the registers' period filters read: MBP-3 (MBP_3_DALC.GetData: symd) lists the investments made in
 -- the period, SH-6 (Form_SH6_DALC.GetData: tDate) the options vested in it.
 ALTER TABLE [tbl_RegisterMBP_3] ADD COLUMN [symd] INT GENERATED ALWAYS AS ([DateInvestment]) VIRTUAL;
 ALTER TABLE [RegisterSH_6] ADD COLUMN [tDate] INT GENERATED ALWAYS AS ([Date_on_which_the_Option_Vested]) VIRTUAL;
--- h54
 -- The loans register's printout (princhg, Clsloan) reads the register's columns under the loan report's names.
 ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [lon_loan_cons] TEXT GENERATED ALWAYS AS ([Nature_Tras]) VIRTUAL;
 ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [Fin_year_rcv_date] DOUBLE GENERATED ALWAYS AS ([Date_Mur]) VIRTUAL;
