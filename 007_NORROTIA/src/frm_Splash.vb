@@ -532,12 +532,28 @@ Public Class frm_Splash
             Me.Hide()
         End If
         ShowLogIn()
-        gg_MdiMain = New MdiMain
-        ' Shown modeless: Mono keeps a modal main window above, and takes the focus back from, every
-        ' window the program opens beside it. The program still ends when the main window closes.
-        AddHandler gg_MdiMain.FormClosed, Sub() Close()
-        gg_MdiMain.Show()
+        ShowMain()
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main window modeless: Mono keeps a modal main window above, and takes the focus back
+    ''' from, every window the program opens beside it. The program still ends when the main window
+    ''' closes. An error that no screen catches shows the framework's error dialog in front of the
+    ''' main window: Ignore goes on, Abort ends the program.
+    ''' </summary>
+    Public Sub ShowMain()
+        gg_MdiMain = New MdiMain
+        AddHandler gg_MdiMain.FormClosed, Sub() Close()
+        RemoveHandler Application.ThreadException, AddressOf ShowError
+        AddHandler Application.ThreadException, AddressOf ShowError
+        gg_MdiMain.Show()
+    End Sub
+
+    Private Sub ShowError(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
+        Using dlg As New ThreadExceptionDialog(e.Exception)
+            If dlg.ShowDialog(gg_MdiMain) = DialogResult.Abort Then Application.Exit()
+        End Using
     End Sub
 
     Public Sub DeleteShortCut()

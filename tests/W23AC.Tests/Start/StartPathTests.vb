@@ -45,8 +45,10 @@ Namespace Start
 
         ' Message boxes and the start pop-up are modal: close every dialog but the forms under test.
         Private m_UnderTest As New List(Of Form)
+        Private m_ErrorShownOver As Form
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If TypeOf f Is ThreadExceptionDialog AndAlso f.Visible Then m_ErrorShownOver = f.Owner
                 If Not m_UnderTest.Contains(f) Then f.Close()
             Next
         End Sub
@@ -73,15 +75,21 @@ Namespace Start
             Assert.False(login.Visible)
             Assert.Equal(1, CLSCompny.c_CompId)
 
-            Dim main As New MdiMain
+            Dim splash As New frm_Splash
+            splash.ShowMain()
+            Dim main As MdiMain = gg_MdiMain
             m_UnderTest.Add(main)
-            gg_MdiMain = main
-            main.Show()
             Application.DoEvents()
             ' One menu strip, whose Company menu is the one the launchers are joined to.
             Dim strips = main.Controls.OfType(Of MenuStrip)().ToList()
             Assert.Single(strips)
             Assert.Equal("Company", strips(0).Items(0).Text)
+
+            ' An error that no screen catches (View PDF 21A7C's shell open, say) shows the framework's
+            ' error dialog in front of the main window, which answers again once it is dismissed.
+            Application.OnThreadException(New System.ComponentModel.Win32Exception("Access denied"))
+            Assert.Same(main, m_ErrorShownOver)
+            Assert.True(main.Visible AndAlso main.Enabled)
             main.Close()
         End Sub
     End Class
