@@ -285,7 +285,8 @@ Partial Class cls_ImportForm23AC
     Friend Sub importAttachment()
     End Sub
     Friend Const INFO_ALREADY_IMPORTED As String = ": its warehouse register is already imported for the year. Import it again?"
-    ' The instance's contexts (table Context: ContextId, FYear = the year its period ends). The
+    ' The instance's contexts (table Context: ContextId, FYear = the financial year its period ends in,
+    ' named by the year it starts, as the year chosen, e.g. 2026 for a period ending 2027-03-31). The
     ' database keeps no numbered context tables, so get_context finds none in them.
     Friend Sub load_contexts()
         ds_context = New DataSet
@@ -295,8 +296,9 @@ Partial Class cls_ImportForm23AC
         For Each ctx As System.Xml.XmlElement In xmlDoc.GetElementsByTagName("xbrli:context")
             Dim periodEnd As System.Xml.XmlNodeList = ctx.GetElementsByTagName("xbrli:endDate")
             If periodEnd.Count = 0 Then periodEnd = ctx.GetElementsByTagName("xbrli:instant")
-            If periodEnd.Count > 0 AndAlso periodEnd.Item(0).InnerText.Trim.Length >= 4 Then
-                dt.Rows.Add(ctx.GetAttribute("id"), CInt(Val(periodEnd.Item(0).InnerText.Trim.Substring(0, 4))))
+            If periodEnd.Count > 0 AndAlso periodEnd.Item(0).InnerText.Trim.Length >= 7 Then
+                Dim ends As String = periodEnd.Item(0).InnerText.Trim
+                dt.Rows.Add(ctx.GetAttribute("id"), CInt(Val(ends.Substring(0, 4))) - If(Val(ends.Substring(5, 2)) <= 3, 1, 0))
             End If
         Next
     End Sub
@@ -376,17 +378,20 @@ Partial Class cls_ImportForm23AC
     End Sub
     ' The id of the tag an earlier import saved for that element, form type, year (and context), 0 when
     ' none: a re-import updates its rows (the data layer updates a tag with an id) instead of adding them again.
+    ' A year saved under another context (last year's file held it as its current year) is the same value.
     Private m_SavedTags As New Dictionary(Of Integer, DataTable)
+    Private ReadOnly m_TakenTags As New List(Of Integer)
     Private Function SavedTagId(ByVal elementName As String, ByVal formType As String, ByVal fyear As Integer, ByVal contextRef As String) As Integer
         If Not m_SavedTags.ContainsKey(fyear) Then
             Dim ds As DataSet = New W23ACBLL.FinancialTag_BLL().GetData_Compare(fyear, CLSCompny.c_CompId)
             m_SavedTags(fyear) = If(ds IsNot Nothing AndAlso ds.Tables.Count > 0, ds.Tables(0), Nothing)
         End If
         If m_SavedTags(fyear) Is Nothing Then Return 0
-        For Each r As DataRow In m_SavedTags(fyear).Rows
-            If NullToString(r("ElementName")) = elementName AndAlso NullToString(r("FrmType")) = formType AndAlso (contextRef Is Nothing OrElse NullToString(r("FlagC1")) = contextRef) Then Return CInt(r("ID"))
-        Next
-        Return 0
+        Dim same = m_SavedTags(fyear).Select().Where(Function(r) NullToString(r("ElementName")) = elementName AndAlso NullToString(r("FrmType")) = formType AndAlso Not m_TakenTags.Contains(CInt(r("ID"))))
+        Dim hit As DataRow = If(same.FirstOrDefault(Function(r) contextRef Is Nothing OrElse NullToString(r("FlagC1")) = contextRef), same.FirstOrDefault())
+        If hit Is Nothing Then Return 0
+        m_TakenTags.Add(CInt(hit("ID")))
+        Return CInt(hit("ID"))
     End Function
     Friend Sub SaveCompanyTagData(ByVal arg1 As Object)
     End Sub

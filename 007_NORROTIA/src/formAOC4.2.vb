@@ -322,7 +322,8 @@ Partial Public Class formAOC4
     Private Sub TextBindAdd(ByVal Label As Label, ByVal combo As WebControl.WebCombo)
         aoc4bl.Data_FormAOC4.id = CType(Common.GenFunction.NullCheck(combo.Tag, "B"), Long)
         Try
-            aoc4bl.Data_FormAOC4.datainput = combo.ItemData(combo.SelectedIndex)
+            ' With nothing chosen the list gives no value: the answer is saved empty, as it is shown again.
+            aoc4bl.Data_FormAOC4.datainput = Convert.ToString(combo.ItemData(combo.SelectedIndex))
 
         Catch ex As Exception
 

@@ -26,13 +26,13 @@ Partial Class formAOC4
     End Sub
     Private Sub ExpenditureBind()
     End Sub
-    ' Each answer SavingBind writes, shown again with its row's id, so the next save updates it (the two
-    ' certificate lists, which nothing fills here, apart).
+    ' Each answer SavingBind writes, shown again with its row's id, so the next save updates it.
     Private Sub FillFormData()
         DisplayItems(Label1, TextBox1)
         DisplayItems(Label2, TextBox2)
         DisplayItems(Label3, TextBox3)
         DisplayItems1(Label4, TextBox4)
+        DisplayItems(Label5, CBcaph7_1)
         DisplayItems(Label6, TextBox5)
         DisplayItems(Label7, TextBox6)
         DisplayItems(Label8, TextBox7)
@@ -45,6 +45,7 @@ Partial Class formAOC4
         DisplayItems2(lblValue, lblYear1, txtValue1)
         DisplayItems2(lblValue, lblYear2, txtValue2)
         DisplayItems2(lblValue, lblYear3, txtValue3)
+        DisplayItems(Label40, CBcaph7_2)
         DisplayFromDataSet(lbl_poli, rb_ploiY, rb_ploiN)
         DisplayItems(lbl_othSpecify, Txt_othsefy)
     End Sub
@@ -224,7 +225,8 @@ Partial Class formAOC4
     Private ReadOnly pnlAnswers As New Panel With {.Name = "pnlAnswers", .AutoScroll = True}
     Private Sub PlaceAnswers()
         Dim rows As Control()() = {New Control() {Label1, TextBox1}, New Control() {Label2, TextBox2}, New Control() {Label3, TextBox3},
-            New Control() {Label4, TextBox4}, New Control() {Label6, TextBox5}, New Control() {Label7, TextBox6}, New Control() {Label8, TextBox7}}
+            New Control() {Label4, TextBox4}, New Control() {Label5, CBcaph7_1}, New Control() {Label6, TextBox5}, New Control() {Label7, TextBox6},
+            New Control() {Label8, TextBox7}, New Control() {Label40, CBcaph7_2}}
         Dim keys As Label() = {Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8, Label40, lbl_poli, lbl_othSpecify}
         Dim names As String() = Split("Label1 Label2 Label3 Label4 Label5 Label6 Label7 Label8 Label40 lbl_poli lbl_othSpecify")
         For i As Integer = 0 To keys.Length - 1

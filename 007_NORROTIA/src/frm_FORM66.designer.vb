@@ -207,7 +207,7 @@ Partial Class frm_FORM66
         Me.lbl_Signedby.Name = "lbl_Signedby"
         Me.lbl_Signedby.Size = New System.Drawing.Size(112, 17)
         Me.lbl_Signedby.TabIndex = 179
-        Me.lbl_Signedby.Tag = ""
+        Me.lbl_Signedby.Tag = "SIGNEDBY"
         Me.lbl_Signedby.Text = "Signed by    :"
         '
         'Label50
@@ -242,7 +242,7 @@ Partial Class frm_FORM66
         Me.lbl_DeclDate66.Name = "lbl_DeclDate66"
         Me.lbl_DeclDate66.Size = New System.Drawing.Size(38, 17)
         Me.lbl_DeclDate66.TabIndex = 10
-        Me.lbl_DeclDate66.Tag = ""
+        Me.lbl_DeclDate66.Tag = "DECLDATE"
         Me.lbl_DeclDate66.Text = "Date"
         '
         'GroupBox7

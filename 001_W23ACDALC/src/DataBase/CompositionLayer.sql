@@ -5304,7 +5304,7 @@ CREATE VIEW [Form23ACA] AS SELECT g.[Fyear] AS [Fyear], (SELECT COUNT(*) FROM [G
     UNION ALL SELECT 'Desc_Pro_Srvice' UNION ALL SELECT 'Trnovr_Hghst_Contributing_Pro_Srvc') c;
 -- The Form 66 XML layout that cls_GenerateXMLForm66 walks in table order (read as XMLStructureMas_66):
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value saved on the Form 66
--- screen (tblGeneralInfo) under the element name SchemeName, shown by WidthPattern (1 a number, 4 YES/NO, 5 a date).
+-- screen (tblGeneralInfo) under the element name SchemeName, shown by WidthPattern (1 a number, 3 text, 4 YES/NO, 5 a date).
 INSERT INTO [MasterDetail_66] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
   ('Form66', '1', NULL, NULL, NULL, NULL, 1),
   ('FINSTARTDATE', '3', '6', 'tblGeneralInfo', 'FINSTARTDATE', '5', 2),
@@ -5315,7 +5315,9 @@ INSERT INTO [MasterDetail_66] ([ElementName], [Children], [DataType], [MasterNam
   ('QQQQF', '3', '6', 'tblGeneralInfo', 'QQQQF', '4', 7),
   ('DTEXTGRANT', '3', '6', 'tblGeneralInfo', 'DTEXTGRANT', '5', 8),
   ('AUTHCAPDIR', '3', '6', 'tblGeneralInfo', 'AUTHCAPDIR', '1', 9),
-  ('Form66', '2', NULL, NULL, NULL, NULL, 10);
+  ('SIGNEDBY', '3', '6', 'tblGeneralInfo', 'SIGNEDBY', '3', 10),
+  ('DECLDATE', '3', '6', 'tblGeneralInfo', 'DECLDATE', '5', 11),
+  ('Form66', '2', NULL, NULL, NULL, NULL, 12);
 -- Form 66's signatory list reads the same auditors (ScheduleData) and finds the saved signatory among them by ID.
 DROP VIEW [ScheduleData];
 CREATE VIEW [ScheduleData] AS SELECT [auditor_name] AS [Auditor], '' AS [Auditor_firm], '' AS [Auditor_lastname], [id] AS [designation_id], [id] AS [ID] FROM [AuditorMaster];

@@ -25,12 +25,20 @@ Namespace XmlImport
         <Fact>
         Public Sub GenerateWritesTheFiguresSavedForTheYear()
             Exec("INSERT INTO DesignationMas (Designation, IsActive) VALUES ('Director', 'A')")
+            ' The year chosen is 2023, the year 2023-24: its balance sheet ends 2024-03-31. A balance
+            ' sheet a year earlier, imported first, has its year 2022-23 updated by the later one's.
+            Dim earlier As String = Path.Combine(m_Folder, "Earlier.xbrl")
+            File.WriteAllText(earlier, File.ReadAllText(Fixture("BalanceSheet23AC.xbrl")).Replace("2023-03-31", "2022-03-31").Replace("2024-03-31", "2023-03-31"))
+            m_PickFile = earlier
+            Call New cls_ImportForm23AC().ImportBalanceSheet()
+            Pump(300)
             m_PickFile = Fixture("BalanceSheet23AC.xbrl")
             Call New cls_ImportForm23AC().ImportBalanceSheet()
             Pump(300)
             m_PickFile = Fixture("ProfitLoss.xml")
             Call New cls_ImportForm23AC().ImportProfitLoss()
             Pump(300)
+            Assert.Equal(1, Rows("SELECT ID FROM FinancialTag WHERE ElementName = 'Assets' AND FYear = 2022").Rows.Count)
             Exec("INSERT INTO AuditorMaster (auditor_name, display_name) VALUES ('R Shah', 'R Shah')")
             Dim main As New MdiMain
             m_UnderTest.Add(main)

@@ -120,7 +120,9 @@ Namespace XmlImport
             agm.Checked = True
             agm.Value = New Date(year + 1, 9, 20)
             Field(Of DateTimePicker)(frm, "dt_frmDueDateAGM").Checked = True
-            Field(Of DateTimePicker)(frm, "dtp_dated").Checked = True
+            Dim dated = Field(Of DateTimePicker)(frm, "dtp_dated")
+            dated.Checked = True
+            dated.Value = New Date(year + 1, 9, 25)
             Field(Of TextBox)(frm, "txt_frmAuthCapital").Text = "50"
             Field(Of Button)(frm, "btn_Save").PerformClick()
             Pump(800)
@@ -134,6 +136,7 @@ Namespace XmlImport
             Assert.Equal("50", Field(Of TextBox)(again, "txt_frmAuthCapital").Text)
             Assert.Equal(New Date(year + 1, 9, 20), Field(Of DateTimePicker)(again, "dt_frmAGMDate").Value.Date)
             Assert.Equal("R Shah", Field(Of ComboBox)(again, "cmb_signdby").Text.Trim)
+            Assert.Equal(New Date(year + 1, 9, 25), Field(Of DateTimePicker)(again, "dtp_dated").Value.Date)
             again.Close()
             Dim made = Written(Application.StartupPath, "Temp*.xml", Sub() Field(Of Button)(frm, "Button1").PerformClick())
             Assert.True(made.Count = 1, String.Join("|", m_Messages))
@@ -144,6 +147,9 @@ Namespace XmlImport
             Assert.Equal(year & "-04-01", xml.Element("FINSTARTDATE").Value)
             Assert.Equal("YES", xml.Element("QQQQG").Value)
             Assert.Equal("50", xml.Element("AUTHCAPDIR").Value)
+            ' The signatory (the auditor's id, as the screen saves it) and the declaration's date.
+            Assert.Equal("1", xml.Element("SIGNEDBY").Value)
+            Assert.Equal((year + 1) & "-09-25", xml.Element("DECLDATE").Value)
         End Sub
 
         <Fact>

@@ -346,14 +346,19 @@ Namespace XmlImport
             For Each name In {"TextBox1", "TextBox2", "btnSave"}
                 AssertPlaced(ctl(frm, name))
             Next
+            For Each name In {"CBcaph7_1", "CBcaph7_2"}
+                AssertPlaced(DirectCast(GetType(formAOC4).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control))
+            Next
             ctl(frm, "TextBox1").Text = "CSR committee formed"
             ctl(frm, "TextBox2").Text = "Education"
             DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
-            ' An edit to a saved answer updates its row.
+            Dim answers As Integer = Rows("SELECT Id FROM Form_AOC4").Rows.Count
+            ' An edit to a saved answer updates its row, and a save adds no rows.
             ctl(frm, "TextBox2").Text = "Health"
             DirectCast(ctl(frm, "btnSave"), Button).PerformClick()
             Pump(800)
+            Assert.Equal(answers, Rows("SELECT Id FROM Form_AOC4").Rows.Count)
             frm.Close()
             Dim again = open()
             Assert.Equal("CSR committee formed", ctl(again, "TextBox1").Text)
@@ -391,7 +396,7 @@ Namespace XmlImport
             Assert.True(saved.Rows.Count = 3, String.Join("|", m_Messages))
             Assert.Equal("ShareCapital", saved.Rows(1)(0))
             Assert.Equal(90000.0, CDbl(saved.Rows(1)(1)))
-            Assert.Equal(2022, CInt(saved.Rows(1)(2)))
+            Assert.Equal(2021, CInt(saved.Rows(1)(2))) ' as at 2022-03-31: the year 2021-22
             Assert.Contains("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
         End Sub
 
