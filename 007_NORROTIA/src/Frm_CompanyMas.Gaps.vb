@@ -202,6 +202,17 @@ Partial Class Frm_CompanyMas
             Dim ctl As Control = TryCast(fi.GetValue(Me), Control)
             If ctl IsNot Nothing AndAlso ctl.Name = "" Then ctl.Name = fi.Name.TrimStart("_"c)
         Next
+        ' The prefill fills the fields the save reads (one value under two names): those of a new company,
+        ' or of the company opened for update. Its own boxes leave the screen.
+        Dim prefilled As Control() = {txtCompanyName, txtComMailID, txtPinCode, txtAdd1, txtadd2, txtcity, dpdateOfincorporation}
+        all.RemoveAll(Function(c) Array.IndexOf(prefilled, c) >= 0)
+        txtCompanyName = If(bEditFlag, txt_CompanyNameB, NewCompanyControl1_companyname)
+        txtComMailID = If(bEditFlag, txt_regemailid, WebText_RegEmail)
+        txtPinCode = If(bEditFlag, txt_regpin, WebText_RegPin)
+        txtAdd1 = If(bEditFlag, txt_regadd1, WebText_RegAdd1)
+        txtadd2 = If(bEditFlag, txt_regadd2, WebText_RegAdd1_2)
+        txtcity = If(bEditFlag, Txt_reg_city, webText_RegCity)
+        dpdateOfincorporation = If(bEditFlag, dtp_VerificationDclrs, dtDt_DtOfIncorp)
         Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
         Me.SuspendLayout()
         ' A user name and password are kept as typed, the password hidden.
@@ -210,8 +221,9 @@ Partial Class Frm_CompanyMas
         WebText_Password.UseSystemPasswordChar = True
         ' Escape closes the form (Frm_CompanyMas_KeyDown), which the form sees first only with KeyPreview.
         Me.KeyPreview = True
-        For Each c As Control In all
+        For Each c As Control In all.Concat(prefilled)
             Me.Controls.Remove(c)
+            If Array.IndexOf(prefilled, c) >= 0 Then Continue For
             If (TypeOf c Is Label AndAlso c.Text = "") OrElse ((TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl) AndAlso c.Controls.Count = 0) Then Continue For
             If TypeOf c Is ButtonBase AndAlso c.Text = "" Then c.Text = c.Name
             Dim cell As New FlowLayoutPanel With {.Width = 310, .Height = 28, .Margin = New Padding(2)}

@@ -243,9 +243,19 @@ Namespace XmlImport
             Field(Of Button)(frm, "btnPreFill").PerformClick()
             Pump(300)
             Assert.Equal("companyID=U72200MH2009PTC191234", m_Requests.Single())
-            Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "txtCompanyName").Text)
-            Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "txtComMailID").Text.ToLower)
-            Assert.Contains("400050", Field(Of TextBox)(frm, "txtPinCode").Text)
+            Assert.Equal("ACME SOFTWARE PRIVATE LIMITED", Field(Of TextBox)(frm, "NewCompanyControl1_companyname").Text)
+            Assert.Equal("info@acme.example", Field(Of TextBox)(frm, "WebText_RegEmail").Text.ToLower)
+            Assert.Contains("400050", Field(Of TextBox)(frm, "WebText_RegPin").Text)
+            ' Saved as a new company, with what the prefill filled.
+            Field(Of TextBox)(frm, "NewCompanyControl1_DisplayName").Text = "Acme"
+            Field(Of TextBox)(frm, "WebText_Username").Text = "user"
+            Field(Of TextBox)(frm, "WebText_Password").Text = "pw"
+            Field(Of Button)(frm, "Button_Save").PerformClick()
+            Pump(300)
+            Assert.Equal(1, Rows("SELECT * FROM comaster WHERE CompanyName = 'ACME SOFTWARE PRIVATE LIMITED'").Rows.Count)
+            Dim office = Rows("SELECT email, Pin FROM tblAddress WHERE Pin LIKE '%400050%'")
+            Assert.Equal(1, office.Rows.Count)
+            Assert.Equal("info@acme.example", CStr(office.Rows(0)(0)).ToLower)
         End Sub
 
         ' The portal on this machine (McaHost): a page for the session, an image for the captcha. A plain
