@@ -24,8 +24,8 @@ Public Class SubsidiaryComp_BLL
     ''' </summary>
     Dim LsubCmp As New ArrayList
     ''' <summary>
-    ''' Filled by CINExistCheck when the CIN check returns True. It is separate from the
-    ''' webexception parameter of Insert.
+    ''' Filled by CINExistCheck when the CIN check returns True; Insert hands it to its caller
+    ''' as the webexception parameter.
     ''' </summary>
     Dim cinWebException As BrasatiaException.BrasatiaException
 
@@ -53,6 +53,9 @@ Public Class SubsidiaryComp_BLL
                     objRmt = New GetRemotClassObject()
                     Insert = objRmt.Subsidiary_Insert(LsubCmp, CompId, webexception)
                     objRmt.Dispose()
+                Else
+                    ' The CIN check's message reaches the caller's object.
+                    webexception = cinWebException
                 End If
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException

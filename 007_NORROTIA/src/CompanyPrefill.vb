@@ -1234,6 +1234,9 @@ Public Class CompanyPrefill
             End If
         Catch ex As Exception
             CaptchaText = ex.Message
+        Finally
+            ' The captcha response is released, so the search sent next gets a connection to the host.
+            If ImageStream IsNot Nothing Then ImageStream.Close()
         End Try
 
         Return CaptchaText

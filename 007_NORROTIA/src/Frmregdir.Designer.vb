@@ -177,7 +177,7 @@ Partial Class Frmregdir
         '
         'btn_GetDetails
         '
-        Me.btn_GetDetails.Location = New System.Drawing.Point(763, 62)
+        Me.btn_GetDetails.Location = New System.Drawing.Point(342, 374)
         Me.btn_GetDetails.Name = "btn_GetDetails"
         Me.btn_GetDetails.Size = New System.Drawing.Size(98, 23)
         Me.btn_GetDetails.TabIndex = 136

@@ -438,9 +438,9 @@ Public Class Frmregdir
             strCin = Me.CmbdirName.Text.ToString.Trim.Substring(Me.CmbdirName.Text.ToString.Trim.LastIndexOf("(") + 1, Me.CmbdirName.Text.ToString.Trim.LastIndexOf(")") - (Me.CmbdirName.Text.ToString.Trim.LastIndexOf("(") + 1))
             ReadMysqldata(strCin)
             Application.DoEvents()
-            oSplash.Close()
         Catch
         End Try
+        oSplash.Close()
 
     End Sub
 

@@ -111,7 +111,7 @@ Partial Class frm_EquityShareBreakup
         '
         Me.lbl_frmTtlNoShrHld.AutoSize = True
         Me.lbl_frmTtlNoShrHld.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_frmTtlNoShrHld.Location = New System.Drawing.Point(18, 311)
+        Me.lbl_frmTtlNoShrHld.Location = New System.Drawing.Point(18, 367)
         Me.lbl_frmTtlNoShrHld.Name = "lbl_frmTtlNoShrHld"
         Me.lbl_frmTtlNoShrHld.Size = New System.Drawing.Size(185, 16)
         Me.lbl_frmTtlNoShrHld.TabIndex = 948
@@ -137,7 +137,7 @@ Partial Class frm_EquityShareBreakup
         Me.txt_frmTtlNoShrHld.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_frmTtlNoShrHld.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_frmTtlNoShrHld.ListView = Nothing
-        Me.txt_frmTtlNoShrHld.Location = New System.Drawing.Point(205, 307)
+        Me.txt_frmTtlNoShrHld.Location = New System.Drawing.Point(205, 364)
         Me.txt_frmTtlNoShrHld.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_frmTtlNoShrHld.MandatoryField = False
         Me.txt_frmTtlNoShrHld.Max = CType(1.7976931348623157E+308, Double)
@@ -197,7 +197,7 @@ Partial Class frm_EquityShareBreakup
         Me.GroupBox1.Controls.Add(Me.txt_frmCntrlStGovt)
         Me.GroupBox1.Location = New System.Drawing.Point(4, 65)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(298, 243)
+        Me.GroupBox1.Size = New System.Drawing.Size(298, 295)
         Me.GroupBox1.TabIndex = 1
         Me.GroupBox1.TabStop = False
         '
@@ -938,7 +938,7 @@ Partial Class frm_EquityShareBreakup
         Me.btn_save.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_save.Location = New System.Drawing.Point(120, 307)
+        Me.btn_save.Location = New System.Drawing.Point(120, 394)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(89, 32)
         Me.btn_save.TabIndex = 2
@@ -951,7 +951,7 @@ Partial Class frm_EquityShareBreakup
         Me.btn_Close.Font = New System.Drawing.Font("Arial", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(213, 307)
+        Me.btn_Close.Location = New System.Drawing.Point(213, 394)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(89, 32)
         Me.btn_Close.TabIndex = 3
@@ -966,7 +966,7 @@ Partial Class frm_EquityShareBreakup
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(310, 340)
+        Me.ClientSize = New System.Drawing.Size(310, 430)
         Me.Controls.Add(Me.GradientPanel2)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True

@@ -39,7 +39,8 @@ Namespace CompanyPeople
         End Sub
 
         ' The MCA portal on this machine (the McaHost setting): the captcha image, the company's signatories
-        ' by CIN (a director by DIN, a secretary by PAN) and an empty page for any other request.
+        ' by CIN (a director by DIN, a secretary by PAN), a director's companies by DIN and an empty page for
+        ' any other request.
         Private ReadOnly m_McaRequests As New List(Of String)
         Private Sub StartMcaHost()
             Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
@@ -57,12 +58,16 @@ Namespace CompanyPeople
             Dim signatories As Byte() = Text.Encoding.ASCII.GetBytes("<html><table id=""tableSearchResultsByCin""><tr><td>DIN/PAN</td><td>Name</td></tr>" &
                 "<tr><td>01234567</td><td>RAVI SHARMA</td><td>1 MAIN ROAD, MUMBAI, 400050, MAHARASHTRA, INDIA</td><td>Managing Director</td><td>04/01/2020</td><td>Yes</td><td>03/31/2026</td></tr>" &
                 "<tr><td>ABCDE1234F</td><td>ASHA RAO</td><td>2 PARK STREET, PUNE, 411001, MAHARASHTRA, INDIA</td><td>Secretary</td><td>04/01/2021</td><td>No</td><td>-</td></tr></table></html>")
+            Dim directorships As Byte() = Text.Encoding.ASCII.GetBytes("<html><table id=""appCmpTblId""><tr><td>CIN/FCRN</td><td>DIN/PAN</td></tr>" &
+                "<tr><td>U11111MH2001PTC111111</td><td>Beta Private Limited</td><td>04/01/2020</td><td>-</td></tr></table></html>")
             Dim server As New Threading.Thread(Sub()
                                                    Try
                                                        Do
                                                            Dim ctx = host.GetContext()
                                                            m_McaRequests.Add(ctx.Request.Url.AbsolutePath & "?" & New IO.StreamReader(ctx.Request.InputStream).ReadToEnd())
-                                                           Dim body As Byte() = If(ctx.Request.Url.AbsolutePath.Contains("captcha"), captcha, If(ctx.Request.Url.AbsolutePath.Contains("searchByCin"), signatories, Text.Encoding.ASCII.GetBytes("<html></html>")))
+                                                           Dim body As Byte() = If(ctx.Request.Url.AbsolutePath.Contains("captcha"), captcha, If(ctx.Request.Url.AbsolutePath.Contains("searchByCin"), signatories, If(ctx.Request.Url.AbsolutePath.Contains("DirectorDetails"), directorships, Text.Encoding.ASCII.GetBytes("<html></html>"))))
+                                                           ' Its length sent, as a portal sends it: the client keeps the connection for the next request.
+                                                           ctx.Response.ContentLength64 = body.Length
                                                            ctx.Response.OutputStream.Write(body, 0, body.Length)
                                                            ctx.Response.Close()
                                                        Loop
@@ -73,21 +78,23 @@ Namespace CompanyPeople
             NORROTIA.My.MySettings.Default("McaHost") = "http://127.0.0.1:" & port
         End Sub
 
+        ' The captcha is typed and verified; closing the captcha window is confirmed (Answer Yes).
+        Private Shared Function TypeCaptcha(ByVal f As Form) As Boolean
+            If Not TypeOf f Is frm_Captcha_New OrElse Not f.Visible OrElse Field(Of Control)(f, "Txt_Captch").Text <> "" Then Return False
+            Field(Of Control)(f, "Txt_Captch").Text = "AB12CD"
+            ' Pressed once this tick is over: its confirmation is a further dialog.
+            f.BeginInvoke(New Action(AddressOf Field(Of Button)(f, "Btn_VerifyImage").PerformClick))
+            Return True
+        End Function
+
         <Fact>
         Public Sub DirectorListFetchesTheCompanysSignatoriesAndSavesTheTickedOnes()
             Query("update tblCompanyMaster set CompanyCIN = 'U12345MH2020PTC123456'")
             Query("insert into DesignationMas (Designation) values ('Managing Director')")
             Query("insert into DesignationMas (Designation) values ('Company Secretary')")
             StartMcaHost()
-            ' The captcha is typed and verified; closing the captcha window is confirmed.
             Answer = DialogResult.Yes
-            OnDialog = Function(f)
-                           If Not TypeOf f Is frm_Captcha_New OrElse Not f.Visible OrElse Field(Of Control)(f, "Txt_Captch").Text <> "" Then Return False
-                           Field(Of Control)(f, "Txt_Captch").Text = "AB12CD"
-                           ' Pressed once this tick is over: its confirmation is a further dialog.
-                           f.BeginInvoke(New Action(AddressOf Field(Of Button)(f, "Btn_VerifyImage").PerformClick))
-                           Return True
-                       End Function
+            OnDialog = AddressOf TypeCaptcha
             Dim main As New MdiMain
             UnderTest.Add(main)
             gg_MdiMain = main
@@ -271,18 +278,25 @@ Namespace CompanyPeople
             Open(frm)
             Dim names = Field(Of ComboBox)(frm, "CmbdirName").Items.Cast(Of Object)().Select(Function(i) i.ToString.Replace("  ", " ")).ToList()
             Assert.Equal({"Ravi Sharma (01234567)", "Asha Rao"}, names)
-            ' The other directorships typed for the first director come back when he is chosen again.
-            For Each name As String In {"CmbdirName", "grd_InterestDetails", "btn_save"}
+            ' The other directorships, fetched by DIN or typed, for the first director come back when he is chosen again.
+            For Each name As String In {"CmbdirName", "grd_InterestDetails", "btn_save", "btn_GetDetails"}
                 AssertPlaced(Field(Of Control)(frm, name))
             Next
+            StartMcaHost()
+            Answer = DialogResult.Yes
+            OnDialog = Function(f) TypeOf f Is frm_wait OrElse TypeCaptcha(f)
+            ' A director without a DIN gives nothing to fetch; the wait window closes all the same.
+            Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 1
+            Field(Of Button)(frm, "btn_GetDetails").PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)())
             Field(Of ComboBox)(frm, "CmbdirName").SelectedIndex = 0
+            Field(Of Button)(frm, "btn_GetDetails").PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)())
             Dim grid = Field(Of DataGridView)(frm, "grd_InterestDetails")
-            For Each other In {({"U11111MH2001PTC111111", "Beta Private Limited", "Director"}), ({"U22222MH2002PTC222222", "Gamma Private Limited", "Managing Director"})}
-                Dim r = grid.Rows(grid.Rows.Add())
-                r.Cells("CIN").Value = other(0)
-                r.Cells("Column1").Value = other(1)
-                r.Cells("Column3").Value = other(2)
-            Next
+            Dim typed = grid.Rows(grid.Rows.Add())
+            typed.Cells("CIN").Value = "U22222MH2002PTC222222"
+            typed.Cells("Column1").Value = "Gamma Private Limited"
+            typed.Cells("Column3").Value = "Managing Director"
             Field(Of Button)(frm, "btn_save").PerformClick()
             Application.DoEvents()
             Assert.Contains(Shown, Function(m) m.EndsWith("|The Additional Information has been saved successfully."))
@@ -291,7 +305,7 @@ Namespace CompanyPeople
             reopened.SendOption()
             Open(reopened)
             Field(Of ComboBox)(reopened, "CmbdirName").SelectedIndex = 0
-            Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director"},
+            Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Managing Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director"},
                          Field(Of DataGridView)(reopened, "grd_InterestDetails").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CIN").Value & "|" & r.Cells("Column1").Value & "|" & r.Cells("Column3").Value))
         End Sub
 

@@ -173,6 +173,7 @@ Namespace Financial
             Assert.Equal({"U12345MH2020PTC000001", "U12345MH2020PTC000002"}, saved.Cast(Of DataRow)().Select(Function(r) CStr(r("CIN"))))
             Assert.Equal("A", CStr(saved(0)("FlagC1")))
             Assert.Contains("Saved Successfully", m_Messages)
+            Assert.Contains("CIN EXIST", m_Messages)
             Assert.Contains("Total Subsidiary Company Count in General claim:2, Do You Want to Add More?", m_Messages)
 
             ' Reopened as the launcher makes it, the list shows both.
@@ -190,6 +191,10 @@ Namespace Financial
             Dim frm As New frm_EquityShareBreakup
             frm.SendOption("EQUITY")
             Open(frm)
+            ' Each box the job reads, and Save, lies inside its container with nothing in front of it.
+            For Each c In {"txt_frmOthers", "txt_frmTotal", "txt_frmTtlNoShrHld", "btn_save"}.Select(Function(n) Field(Of Control)(frm, n))
+                Assert.True(c.Parent.ClientRectangle.Contains(c.Bounds) AndAlso Not c.Parent.Controls.Cast(Of Control)().TakeWhile(Function(o) o IsNot c).Any(Function(o) o.Bounds.IntersectsWith(c.Bounds)), c.Name)
+            Next
             Field(Of TextBox)(frm, "txt_frmCntrlStGovt").Text = "60"
             Field(Of TextBox)(frm, "txt_frmOthers").Text = "30"
             Click(frm, "btn_save")
