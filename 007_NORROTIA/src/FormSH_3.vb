@@ -417,7 +417,7 @@ Public Class FormSH_3
     ''' 1 upward whenever rows are added; for example, inserting below the second of three rows
     ''' leaves them reading 1, 2, 3, 4. Cell 0 keeps each row's key.
     ''' </summary>
-    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles grd__reg_FormSH2.RowsAdded
+    Private Sub grd__reg__RowsAdded(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd__reg_FormSH2.RowsAdded, grd__reg_FormSH2.UserAddedRow
         Dim I As Integer = 1
         For Each row As DataGridViewRow In grd__reg_FormSH2.Rows
             row.Cells(1).Value = CStr(I)
@@ -677,13 +677,13 @@ Public Class FormSH_3
                 Checkvisble = False
                 Exit Function
             End If
-            If NullToValue(grd__reg_FormSH2.Rows(i).Cells(11).Value, "").Trim.Length = 0 Then
+            If NullToValue(grd__reg_FormSH2.Rows(i).Cells(11).Value, "").ToString.Trim.Length = 0 Then
                 Dim result As DialogResult = MessageBox.Show("سعر الإسمي (ريال)" & " ", _accountof, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 grd__reg_FormSH2.Focus()
                 Checkvisble = False
                 Exit Function
             End If
-            If NullToValue(grd__reg_FormSH2.Rows(i).Cells(12).Value, "").Trim.Length = 0 Then
+            If NullToValue(grd__reg_FormSH2.Rows(i).Cells(12).Value, "").ToString.Trim.Length = 0 Then
                 MessageBox.Show(" مبلغ مكتتب فيه" & " ", _accountof, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 grd__reg_FormSH2.Focus()
                 Checkvisble = False

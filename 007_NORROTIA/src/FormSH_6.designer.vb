@@ -355,7 +355,7 @@ Partial Class FormSH_6
         Me.btn_save.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_save.Location = New System.Drawing.Point(1327, 589)
+        Me.btn_save.Location = New System.Drawing.Point(290, 589)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(92, 29)
         Me.btn_save.TabIndex = 17

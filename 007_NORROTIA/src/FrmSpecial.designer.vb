@@ -39,9 +39,9 @@ Partial Class FrmSpecial
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.lvw_list)
-        Me.GroupBox1.Location = New System.Drawing.Point(1568, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(7, 38)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(112, 20)
+        Me.GroupBox1.Size = New System.Drawing.Size(1180, 525)
         Me.GroupBox1.TabIndex = 64
         Me.GroupBox1.TabStop = False
         '
@@ -50,9 +50,9 @@ Partial Class FrmSpecial
         Me.lvw_list.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader3})
         Me.lvw_list.FullRowSelect = True
         Me.lvw_list.HideSelection = False
-        Me.lvw_list.Location = New System.Drawing.Point(85, 20)
+        Me.lvw_list.Location = New System.Drawing.Point(6, 20)
         Me.lvw_list.Name = "lvw_list"
-        Me.lvw_list.Size = New System.Drawing.Size(1929, 552)
+        Me.lvw_list.Size = New System.Drawing.Size(1168, 499)
         Me.lvw_list.TabIndex = 0
         Me.lvw_list.UseCompatibleStateImageBehavior = False
         Me.lvw_list.View = System.Windows.Forms.View.Details

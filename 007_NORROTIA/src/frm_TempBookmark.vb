@@ -59,6 +59,7 @@ Public Class frm_TempBookmark
     Public Sub SendOption(ByVal FrmType As Integer, Optional ByVal ResolutionMasterId As Integer = 0)
         CurrentFormType = FrmType
         ResolutionMasId = ResolutionMasterId
+        Directory.CreateDirectory(Application.StartupPath & FilePath.ResolutionMasTempStoragePath)
         BindBookmarks()
         If CurrentFormType = enmFromType.ResolutionMaster Then
             OpenMaster()

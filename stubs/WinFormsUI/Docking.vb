@@ -94,6 +94,10 @@ Namespace WeifenLuo.WinFormsUI
             If Not panel.Contents.Contains(Me) Then panel.Contents.Add(Me)
             m_State = state
             If state = DockState.Float OrElse state = DockState.Unknown Then
+                ' A floating form is a window of its own over the panel's window, at least the size of
+                ' a floating pane, whatever size the form itself was given.
+                Me.Owner = TryCast(panel.TopLevelControl, Form)
+                Me.Size = New Drawing.Size(Math.Max(Me.Width, 300), Math.Max(Me.Height, 300))
                 Me.Show()
                 Exit Sub
             End If

@@ -168,7 +168,8 @@ Namespace Meetings
             v.SendOption()
             Field(Of TextBox)(v, "txt_name").Text = "Director Name"
             Field(Of Button)(v, "btn_save").PerformClick()
-            IO.Directory.CreateDirectory(Application.StartupPath & "\TempCon")
+            ' The folder the document is written to is the editor's to make.
+            If IO.Directory.Exists(Application.StartupPath & "\TempCon") Then IO.Directory.Delete(Application.StartupPath & "\TempCon", True)
             ' The editors the saves opened are closed first (each brings the master back, closed here).
             For Each opened In Application.OpenForms.OfType(Of frm_TempBookmark)().ToList()
                 opened.Close()
@@ -178,6 +179,9 @@ Namespace Meetings
             Dim editor = Application.OpenForms.OfType(Of frm_TempBookmark)().Single(Function(e) e.Visible)
             m_UnderTest.Add(editor)
             Dim vars = Field(Of ListView)(editor, "lvw_Diclist")
+            For Each c As Control In {vars, Field(Of Button)(editor, "btn_Save")}
+                Assert.True(c.Visible AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString() & " in " & c.Parent.ClientRectangle.ToString())
+            Next
             Assert.Equal({"#Director Name#"}, Texts(vars, 0))
             vars.Items(0).Selected = True
             Run(editor, "lvw_Diclist_KeyDown", vars, New KeyEventArgs(Keys.Enter))
@@ -187,6 +191,16 @@ Namespace Meetings
             Dim doc As String = IO.Path.Combine(m_Folder, "Resolution.doc")
             IO.File.WriteAllBytes(doc, WebUtilCs.DataSetCodec.DecompressByte(CType(saved("ResData"), Byte())))
             Assert.Contains("Director Name", New Microsoft.Office.Interop.Word.Application().Documents.Open(CObj(doc)).Content.Text)
+            ' Edit Resolution again shows the saved document beside the list.
+            editor.Close()
+            f = Shown(New frm_ResolMaster)
+            f.SendOption()
+            list = Field(Of ListView)(f, "lvw_ResMaster")
+            list.Items(0).Selected = True
+            Field(Of Button)(f, "btn_editDoc").PerformClick()
+            Dim panel As Object = Field(Of Control)(Application.OpenForms.OfType(Of frm_Panelmain)().Single(), "axFrameDManProcess1_edit")
+            Assert.Contains("Director Name", CStr(panel.ActiveDocument.Content.Text))
+            Application.OpenForms.OfType(Of frm_TempBookmark)().Single().Close()
             f = Shown(New frm_ResolMaster)
             f.SendOption()
             list = Field(Of ListView)(f, "lvw_ResMaster")
@@ -214,6 +228,12 @@ Namespace Meetings
             Dim f = CType(Activator.CreateInstance(screen), Form)
             Run(f, "sendoption")
             Shown(f)
+            ' The list shows inside its group box, and the box inside the window.
+            Dim c As Control = Field(Of ListView)(f, "lvw_list")
+            Do Until c Is f
+                Assert.True(c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString() & " lies outside " & c.Parent.Name)
+                c = c.Parent
+            Loop
             Dim name As String = Field(Of ListView)(f, "lvw_list").Items.Cast(Of ListViewItem)().Single().Text
             Assert.Equal(IO.Path.GetFileNameWithoutExtension(files(0)), name)
             ' The file the screen opens for the chosen name.

@@ -196,6 +196,7 @@ Namespace Registers
             TypeIn(grid, 0, 2, "10")
             TypeIn(grid, 0, 4, New Date(2026, 7, 1).ToString("d"))
             TypeIn(grid, 0, 6, New Date(2026, 8, 1).ToString("d"))
+            Assert.True(Reachable(Field(Of Button)(frm, "btn_save")))
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM RegisterSH_6")
@@ -243,24 +244,38 @@ Namespace Registers
             Assert.Equal("1", CStr(grid.Rows(0).Cells(1).Value))
             save.PerformClick()
             Assert.Equal(0, Rows("SELECT * FROM Tbl_SHReg3").Rows.Count)
-            For Each c In {5, 6, 7}
-                TypeIn(grid, 0, c, New Date(2026, 8, c).ToString("d"))
-            Next
-            For Each c In {8, 9, 10, 11, 12, 19, 21}
-                TypeIn(grid, 0, c, "1")
-            Next
-            TypeIn(grid, 0, 16, New Date(2027, 9, 1).ToString("d"))
-            TypeIn(grid, 0, 18, New Date(2027, 9, 1).ToString("d"))
+            Dim fill = Sub(row As Integer)
+                           For Each c In {5, 6, 7}
+                               TypeIn(grid, row, c, New Date(2026, 8, c).ToString("d"))
+                           Next
+                           For Each c In {8, 9, 10, 11, 12, 19, 21}
+                               TypeIn(grid, row, c, "1")
+                           Next
+                           TypeIn(grid, row, 16, New Date(2027, 9, 1).ToString("d"))
+                           TypeIn(grid, row, 18, New Date(2027, 9, 1).ToString("d"))
+                       End Sub
+            fill(0)
             save.PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM Tbl_SHReg3")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal({"1", "Group A", "20260807"}, {CStr(saved.Rows(0)("Refernce_Contract_Entry")), CStr(saved.Rows(0)("Allottee_Name")), CStr(saved.Rows(0)("Issue_Date"))})
+            ' A second entry typed into the grid's new row in the same session is numbered and saved too.
+            TypeIn(grid, 1, 2, "Group B")
+            fill(1)
+            save.PerformClick()
+            Pump()
+            Assert.True(2 = Rows("SELECT * FROM Tbl_SHReg3").Rows.Count, String.Join(" | ", Messages))
             frm.Close()
             Answers(GetType(selectdate)) = Sub(f) Member(Of Button)(f, "btn_OK").PerformClick()
-            grid = Member(Of DataGridView)(Launch(Of FormSH_3)("SH_3ToolStripMenuItem"), "grd__reg_FormSH2")
-            Assert.Equal({"1", "Group A"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value)})
+            frm = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
+            grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Assert.Equal({"1", "Group A", "2", "Group B"}, {CStr(grid.Rows(0).Cells(1).Value), CStr(grid.Rows(0).Cells(2).Value), CStr(grid.Rows(1).Cells(1).Value), CStr(grid.Rows(1).Cells(2).Value)})
             Assert.True(CInt(grid.Rows(0).Cells(0).Value) > 0)
+            ' The reopened entries save again as they stand.
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({"Group A", "Group B"}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name"))))
         End Sub
         <Fact>
         Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
