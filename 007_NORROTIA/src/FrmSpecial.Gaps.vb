@@ -1,7 +1,7 @@
 ' Members that the pieces of FrmSpecial use and no piece declares, written from their callers.
-' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
-' function hands back its first argument, and a Sub does nothing.
 Partial Class FrmSpecial
-    Friend Sub ResizeLvLanguage(ParamArray args() As Object)
+    ''' <summary>Fits the list's columns to the file names it shows.</summary>
+    Friend Sub ResizeLvLanguage(ByVal lvw As ListView)
+        lvw.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
     End Sub
 End Class
