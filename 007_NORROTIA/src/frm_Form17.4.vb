@@ -357,22 +357,22 @@ Partial Public Class frm_Form17
     End Sub
 
     ''' <summary>
-    ''' Reads the template at OldPath and stamps a whole copy into path (not in append mode, which
-    ''' can't flatten), so the template itself is never written. It then loads the XFA data from xmlpath and
-    ''' flattens the form. A null version character keeps the template's PDF version.
+    ''' Reads the template at OldPath and stamps a copy into path in append mode (the final True),
+    ''' so the template itself is never written. It then loads the XFA data from xmlpath, unflattened
+    ''' (flattening drops the XFA data). A null version character keeps the template's PDF version.
     ''' </summary>
     Private Sub FillForm17(ByVal OldPath As String, ByVal path As String, ByVal xmlpath As String)
         Dim reader As PdfReader = New PdfReader(OldPath)
         Dim appearance As Char = CType(vbNullChar, Char)
 
         Try
-            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, False)
+            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, True)
             Dim fields As AcroFields = stamper.AcroFields
             Dim xfa As XfaForm
             xfa = fields.Xfa
             xfa.FillXfaForm(xmlpath)
-            ' Must be set before Close, because Close writes the output file.
-            stamper.FormFlattening = True
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+            stamper.FormFlattening = False
             stamper.Close()
             reader.Close()
         Catch ex As Exception

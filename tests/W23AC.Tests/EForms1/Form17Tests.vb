@@ -55,6 +55,19 @@ Namespace EForms1
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17_2").Rows.Count)
             Assert.Equal(count, Query("SELECT * FROM tbl_Form17").Rows.Count)
             Assert.Equal(1, Query("SELECT * FROM tbl_Form17 WHERE DataInput = 'U12345MH2020PTC111111'").Rows.Count)
+
+            ' Submit fills the template (beside the exe) with the saved values and saves it where the user says.
+            Dim template = IO.Path.Combine(Application.StartupPath, "Template", "Form17CHG4.pdf"), xbrl = IO.Path.Combine(m_Folder, "Form17.xbrl")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(template))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Template", "Form17CHG4.pdf"), template, True)
+            SaveAs = xbrl
+            Press(Field(Of Button)(frm, "btnsubmit"))
+            Pump(2000)
+            Dim reader As New iTextSharp.text.pdf.PdfReader(xbrl)
+            Dim data = reader.AcroFields.Xfa.DatasetsNode.InnerXml
+            reader.Close()
+            Assert.Contains(">U12345MH2020PTC111111<", data)
+            Assert.Contains(">Typed 10<", data)
             frm.Close()
 
             ' The main window's other launcher (U2) finds it too.
