@@ -74,9 +74,10 @@ Partial Class frm_Form1A
     End Sub
     ' The designer gives the form's controls no place, and most fields the save reads (FillForm1AData)
     ' are made here without one: each row of fields is set beside its label, in the save's order,
-    ' under the Save (a box shown as a button, so each press saves), Submit and Close buttons.
+    ' under the Save (a box shown as a button, so each press saves), Submit, Generate XML and Close
+    ' buttons; the promoter and director lists the save reads, and the check before Submit's save, last.
     Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim rows As Control()() = {New Control() {chk_Save_Form1A, btn_Submit_XBRL, btn_Close}, New Control() {lblField01, dtpField01},
+        Dim rows As Control()() = {New Control() {chk_Save_Form1A, btn_Submit_XBRL, btnGenerateXML, btn_Close}, New Control() {lblField01, dtpField01},
             New Control() {lblField02, rdoField02Yes, rdoField02No}, New Control() {lblField03, inpField03},
             New Control() {lblChargeInMCA, drpChargeInMCA_Activeinall, drpChargeInMCA_Partiallysatisfied, drpChargeInMCA_Memorandumofsatisfactiononly, drpChargeInMCA_Fullysatisfied},
             New Control() {lblGSMExemption, rdoGSMExemption_Notified, rdoGSMExemption_NotNotified, rdoGSMExemption_NoInformation},
@@ -93,7 +94,8 @@ Partial Class frm_Form1A
             New Control() {lblField31, txtField31}, New Control() {lblField32, txtField32}, New Control() {lblField33, txtField33},
             New Control() {lblField34, rdoField34}, New Control() {lblField35, rdoField35}, New Control() {lblField36, rdoField36},
             New Control() {lblField37, rdoField37}, New Control() {lblField38, rdoField38}, New Control() {lblField39, rdoField39},
-            New Control() {lblField40, rdoField40}, New Control() {lblField41, cmbField41}, New Control() {lblField42, inpField42}}
+            New Control() {lblField40, rdoField40}, New Control() {lblField41, cmbField41}, New Control() {lblField42, inpField42},
+            New Control() {dgPrommember}, New Control() {dgDirMaster, btnDirectors}, New Control() {rb_State_Proposed, lstv_Statn_Promotr_registred}}
         chk_Save_Form1A.Appearance = Appearance.Button
         WebUtil.PlaceRows(Me, rows)
     End Sub

@@ -160,14 +160,15 @@ End Class
 Partial Public Class frm_Form23
     ' The boxes the save (atv) reads and the load (LoadForm23) fills sit on the pages of the tab
     ' control that the check (aapd) turns to for them, each beside the name of the column it is saved
-    ' in; the boxes no check names go with their neighbours. Save, Generate and Close above.
+    ' in; the boxes no check names go with their neighbours, the row lists the save walks (aue, auf) with
+    ' the lists the check counts. Save, Generate, Close and Generate's merge option above.
     Private Sub PlaceForm23()
         Dim host As New Panel With {.Dock = DockStyle.Fill}
         Dim bar As New Panel With {.Dock = DockStyle.Top, .Height = 36}
-        cmdSave.Text = "Save" : btn_GenerateForm23.Text = "Generate" : cmdClose1.Text = "Close"
+        cmdSave.Text = "Save" : btn_GenerateForm23.Text = "Generate" : cmdClose1.Text = "Close" : chk_mergeresolutions.Text = "Merge resolutions"
         Dim x As Integer = 10
-        For Each c As Control In New Control() {cmdSave, btn_GenerateForm23, cmdClose1}
-            c.SetBounds(x, 6, 90, 24) : bar.Controls.Add(c) : x += 100
+        For Each c As Control In New Control() {cmdSave, btn_GenerateForm23, cmdClose1, chk_mergeresolutions}
+            c.SetBounds(x, 6, If(TypeOf c Is CheckBox, 150, 90), 24) : bar.Controls.Add(c) : x += 100
         Next
         Dim tabs As TabControl = n332078622e9d44ebffd2e1df
         tabs.Dock = DockStyle.Fill
@@ -181,7 +182,8 @@ Partial Public Class frm_Form23
             New Object() {1, nc555eab45d08845ae9f10d45, "DataInput6", n76041893ded822cad95e7825, "DataInput9", ne8546cc76760ca144478fd5a, "DataInput10", n60f36778672960a29dea1793, "FlagC1", nabaf3907d9d8ae0f0abff3e5, "FlagC2"},
             New Object() {2, n4a095b18e3bbcbddb68389e0, "DataInput12", nbd6e29718aa3b7dd0d1df56c, "DataInput13", n730cf5cef8fe9097fe1f450c, "DataInput14", n4e354948009000152409650b, "DataInput15"},
             New Object() {8, ne707bb0255363ce4af4d59c8, "DataInput16 = 1", nf5ced90fd1be73a76a863237, "DataInput16 = 0", n8655173af1ec080de2dae0c6, "DataInput17", n067dba1d4cb3765f24fcd163, "DataInput18",
-                na8d5dd63fba471ebcb1f3e8f, "DataInput19 = 1", n421dd6c30feb9149b349ae67, "DataInput19 = 0", n556fc67dccaa745d4770d698, "DataInput20"},
+                na8d5dd63fba471ebcb1f3e8f, "DataInput19 = 1", n421dd6c30feb9149b349ae67, "DataInput19 = 0", n556fc67dccaa745d4770d698, "DataInput20",
+                n2d88972e9536ba54deed37db, "DataInput17 when enabled", n3d73c0c831c942c1996ca667, "Resolution rows", n4d7b3ef7300acf70c892d832, "Agreement rows", n0c5490ca2f6d61c2d410e790, "Rows the check counts"},
             New Object() {9, ne7cf46a078fed4fafd0b5e3a, "DataInput3", n2b4c342f5433ebe591a1da77, "DataInput4", nca358758f6d27e6cf4527293, "DataInput5", n57a811f1ed181bb2fd2786c1, "DataInput11"}}
         For Each p As Object() In pages
             Dim page As TabPage = tabs.TabPages(CInt(p(0)))

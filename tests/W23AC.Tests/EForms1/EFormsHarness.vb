@@ -106,7 +106,7 @@ Namespace EForms1
             Pump()
         End Sub
 
-        ''' <summary>The control is shown with a size and lies, through each container, inside the form (a scrolling page by its whole area).</summary>
+        ''' <summary>The control is shown with a size and lies, through each container, inside the form (a scrolling page by its whole area), under no other control.</summary>
         Protected Shared Function AssertPlaced(Of T As Control)(ByVal c As T) As T
             Assert.True(c.Width > 0 AndAlso c.Height > 0 AndAlso c.Visible, c.Name & " has no size")
             Dim part As Control = c
@@ -115,6 +115,8 @@ Namespace EForms1
                 Dim page = TryCast(part.Parent, ScrollableControl)
                 Dim area = If(page IsNot Nothing AndAlso page.AutoScroll, page.DisplayRectangle, part.Parent.ClientRectangle)
                 Assert.True(area.Contains(part.Bounds), part.Name & " lies outside " & part.Parent.Name)
+                Dim p = part ' not stacked under a control in front of it
+                Assert.False(p.Parent.Controls.Cast(Of Control).Take(p.Parent.Controls.GetChildIndex(p)).Any(Function(s) s.Visible AndAlso s.Bounds.IntersectsWith(p.Bounds)), p.Name & " lies under another control")
                 part = part.Parent
             End While
             Return c

@@ -12,6 +12,10 @@ Namespace EForms1
             Launch(Main, "CompanyMst")
             Dim frm = Opened(Of frm_Form1A)()
             Assert.NotNull(frm)
+            ' Generate XML, the promoter and director lists the save reads, and what the check before Submit's save reads are reachable.
+            For Each name In {"btnGenerateXML", "dgPrommember", "dgDirMaster", "btnDirectors", "rb_State_Proposed", "lstv_Statn_Promotr_registred"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
             Dim save = Field(Of CheckBox)(frm, "chk_Save_Form1A")
             Press(save)
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)

@@ -13,6 +13,13 @@ Namespace EForms1
             Launch(Main, "ITRRIT_Form23")
             Dim frm = Opened(Of frm_Form23)()
             Dim tabs = Field(Of TabControl)(frm, "n332078622e9d44ebffd2e1df")
+            ' Generate's merge option, and on page 9 the row lists the save walks and the check counts, are reachable.
+            AssertPlaced(Field(Of CheckBox)(frm, "chk_mergeresolutions"))
+            tabs.SelectedIndex = 8
+            For Each name In {"n2d88972e9536ba54deed37db", "n3d73c0c831c942c1996ca667", "n4d7b3ef7300acf70c892d832", "n0c5490ca2f6d61c2d410e790", "n556fc67dccaa745d4770d698"}
+                AssertPlaced(Field(Of Control)(frm, name))
+            Next
+            tabs.SelectedIndex = 0
             ' Save on an empty screen: the filing-type check answers on the first page.
             Messages.Clear()
             Field(Of Button)(frm, "cmdSave").PerformClick()
