@@ -363,6 +363,7 @@ Public Class frm_FormMBP1
             _FormMBP1BLL.Data_FormMBP1.Shareholding = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(1).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.Data_FormMBP1.DateIntrstChanged = CStr(WebControlCS.UtilHelper.DateToNumber(Convert.ToDateTime(Me.grd_NoticeDetails.Rows(i).Cells(3).Value, New Globalization.CultureInfo("en-IN"))))
             _FormMBP1BLL.Data_FormMBP1.FrmType = _tit
+            _FormMBP1BLL.Data_FormMBP1.FYear = _formid
             _FormMBP1BLL.Data_FormMBP1.FlagC1 = CStr(UtilsStrings.NullToValue(Me.grd_NoticeDetails.Rows(i).Cells(5).Value, XMLTEXTBOX_DEFAULT_LENGTH))
             _FormMBP1BLL.AddFormMBP1List()
         Next
@@ -460,9 +461,9 @@ Public Class frm_FormMBP1
                         Me.txt_Place.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_PLACE), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.dtp_Date.Checked = True
                         Me.dtp_Date.Value = CDate(WebControlCS.UtilHelper.NumberToDate(tmpDtr1(0).Item(TABLE_DATE)))
-                        ' Selects the director by display text; the saved FLAG_N1 value is the
+                        ' Selects the director by display text; the saved DirectorID value is the
                         ' director id passed to GetDirectorName.
-                        Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_FLAG_N1), "0")))
+                        Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr1(0).Item("DirectorID"), "0")))
                         Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Address.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_INDICATE_NAME), XMLTEXTBOX_DEFAULT_LENGTH))
                     End If
@@ -633,7 +634,7 @@ Public Class frm_FormMBP1
     End Sub
 
     ''' <summary>
-    ''' Looks for a saved header whose FLAG_N1 equals the selected director's id. When one exists,
+    ''' Looks for a saved header whose DirectorID equals the selected director's id. When one exists,
     ''' it adopts that header's id, place, date, DIN and address and lists the director's stored
     ''' company rows, setting _newadd, _flg and the overview report type. When none exists, the grid
     ''' stays empty and _FormMBP1_ID is left as the caller set it.
@@ -644,14 +645,14 @@ Public Class frm_FormMBP1
         If Not _ds_data Is Nothing Then
             If Not _ds_data.Tables(XMLTABLE_FORM12_Audit) Is Nothing Then
                 If _ds_data.Tables(XMLTABLE_FORM12_Audit).Rows.Count > 0 Then
-                    Dim tmpDtr() As DataRow = _ds_data.Tables(XMLTABLE_FORM12_Audit).Select(TABLE_FLAG_N1 & " = '" & Me.cmb_NameOfDir.ItemData(Me.cmb_NameOfDir.SelectedIndex) & "'")
+                    Dim tmpDtr() As DataRow = _ds_data.Tables(XMLTABLE_FORM12_Audit).Select("DirectorID = '" & Me.cmb_NameOfDir.ItemData(Me.cmb_NameOfDir.SelectedIndex) & "'")
                     If tmpDtr.Length > 0 Then
                         _newadd = True
                         _FormMBP1_ID = CInt(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_MAIN_ID), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Place.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_PLACE), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.dtp_Date.Checked = True
                         Me.dtp_Date.Value = CDate(WebControlCS.UtilHelper.NumberToDate(tmpDtr(0).Item(TABLE_DATE)))
-                        Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_FLAG_N1), "0")))
+                        Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr(0).Item("DirectorID"), "0")))
                         Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Address.Text = CStr(UtilsStrings.NullToValue(tmpDtr(0).Item(TABLE_INDICATE_NAME), XMLTEXTBOX_DEFAULT_LENGTH))
                         If Not _ds_Dirdetails Is Nothing Then

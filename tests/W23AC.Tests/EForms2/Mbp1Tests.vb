@@ -35,6 +35,7 @@ Namespace EForms2
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
             Assert.Equal("20140615", Rows("SELECT DateIntrstChanged FROM tbl_FormMBP1").Rows(0)(0))
+            Assert.Equal(2023L, Rows("SELECT FYear FROM tbl_FormMBP1").Rows(0)(0))
             f.Close()
 
             launch()
@@ -50,6 +51,7 @@ Namespace EForms2
             Dim g = main.MdiChildren.OfType(Of frm_FormMBP1)().Single(Function(x) x IsNot f)
             m_UnderTest.Add(g)
             Assert.Equal("Mumbai", Member(Of TextBox)(g, "txt_Place").Text)
+            Assert.Equal("Asha Rao ", Member(Of WebControl.WebCombo)(g, "cmb_NameOfDir").Text)
             Dim grid = Member(Of DataGridView)(g, "grd_NoticeDetails")
             Assert.Equal("Beta Private Limited", CStr(grid.Rows(0).Cells(0).Value))
             Assert.Equal("U12345MH2010PTC012345", CStr(grid.Rows(0).Cells(1).Value))
