@@ -30,9 +30,9 @@ Namespace WebControlCS
             Return Safe(value).Trim()
         End Function
 
-        ''' <summary>The value, or the default when it is Nothing, DBNull or empty text.</summary>
+        ''' <summary>The value, or the default when it is Nothing, DBNull or empty text; the number kind "H" (a sheet's figure or a row id) gives 0.</summary>
         Public Shared Function NullToValue(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
-            If IsNull(value) OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0) Then Return defaultValue
+            If IsNull(value) OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0) Then Return If(TypeOf defaultValue Is String AndAlso CStr(defaultValue) = "H", CObj(0), defaultValue)
             ' A calendar cell holds a Date; with a text default the caller reads it as text.
             If TypeOf value Is Date AndAlso TypeOf defaultValue Is String Then Return CStr(value)
             Return value

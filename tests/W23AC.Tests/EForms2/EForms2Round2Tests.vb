@@ -36,15 +36,20 @@ Namespace EForms2
             sheet("G7").Value = "01-May-2010"
             sheet("I7").Value = 1500
             sheet("J7").Value = 15
+            ' An investor named without its shares is saved with none, not stopped by a cast.
+            sheet("A8").Value = "Delta Trust"
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith("Data saved successfully."))
             Assert.Equal("Globe Fund", Rows("SELECT Inve_Name FROM FIIdetailMGT7 WHERE Fyear = 2023").Rows(0)(0))
+            Assert.Equal(0.0, CDbl(Rows("SELECT Noofshare FROM FIIdetailMGT7 WHERE Inve_Name = 'Delta Trust'").Rows(0)(0)))
             Dim again As New Frm_ShareHolding
             again.SendOption()
             Open(again)
             Dim shown = Member(Of AxOWC11.AxSpreadsheet)(again, "WebSpreadsheet1").ActiveSheet
             Assert.Equal("Globe Fund", CStr(shown("A7").Value))
             Assert.Equal(1500.0, CDbl(shown("I7").Value))
+            Assert.Equal("Delta Trust", CStr(shown("A8").Value))
         End Sub
     End Class
 End Namespace
