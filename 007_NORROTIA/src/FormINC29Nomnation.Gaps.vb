@@ -276,7 +276,8 @@ End Class
 Partial Class FormINC29Nomnation
     ' One set of controls for the user, the save (InsertData) and the load (RefreshData): each label
     ' carries the tag its row is saved under (its own name) and shows it beside the box the user
-    ' fills, two a row on a panel laid over the designer's unplaced controls; Save and Close below.
+    ' fills, two a row on a panel; Save and Close below. The designer's other controls, which no save or
+    ' load reads, stay off the screen.
     Private Sub PlaceNominationRows()
         Dim boxes() As String = ("TextBox1 TextBox2 TextBox3 TextBox4 TextBox5 TextBox6 TextBox7 RadioButton1 DateTimePicker1 " &
             "TextBox8 WebCombo1 WebCombo2 comboKodePosKantorPusat WebCombo3 WebCombo4 WebCombo5 TextBox9 TextBox10 TextBox11 " &
@@ -304,6 +305,10 @@ Partial Class FormINC29Nomnation
             For m As Integer = 1 To 12
                 c.Items.Add(MonthName(m)) : c.ItemData.Add(m)
             Next
+        Next
+        ' A list is saved by its chosen item (ItemData), so none takes typed text.
+        For Each c As WebControl.WebCombo In page.Controls.OfType(Of WebControl.WebCombo)()
+            c.DropDownStyle = ComboBoxStyle.DropDownList
         Next
         buttonSimpan.Text = "Save" : btn_Clos1se.Text = "Close"
         buttonSimpan.SetBounds(10, 13 + 22 * 28 + 10, 90, 26) : btn_Clos1se.SetBounds(110, buttonSimpan.Top, 90, 26)

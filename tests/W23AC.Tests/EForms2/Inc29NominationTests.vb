@@ -11,6 +11,11 @@ Namespace EForms2
             Dim f As New FormINC29Nomnation
             f.Sendoption()
             Open(f)
+            ' Every text box the screen shows is one the save and the load read.
+            Assert.Equal(30, Boxes(f).Count())
+            For Each t In Boxes(f)
+                t.Text = "v" & t.Name
+            Next
             Member(Of TextBox)(f, "TextBox1").Text = "Ravi Kumar"
             Member(Of RadioButton)(f, "RadioButton2").Checked = True
             Member(Of WebControl.WebCombo)(f, "WebCombo6").SelectedIndex = 2
@@ -33,11 +38,16 @@ Namespace EForms2
             g.Sendoption()
             Open(g)
             Assert.Equal("Ravi K", Member(Of TextBox)(g, "TextBox1").Text)
+            Assert.All(Boxes(g).Where(Function(t) t.Name <> "TextBox1"), Sub(t) Assert.Equal("v" & t.Name, t.Text))
             Assert.True(Member(Of RadioButton)(g, "RadioButton2").Checked)
             Assert.Equal(2, Member(Of WebControl.WebCombo)(g, "WebCombo6").SelectedIndex)
             Assert.True(Member(Of CheckBox)(g, "CheckBox1").Checked)
             Assert.Equal(New Date(1990, 5, 17), Member(Of DateTimePicker)(g, "DateTimePicker1").Value.Date)
             Assert.Equal({"Record saved successfully.", "Record saved successfully."}, m_Closed.Select(Function(m) m.Substring(m.IndexOf(": ") + 2)))
         End Sub
+
+        Private Shared Function Boxes(ByVal c As Control) As IEnumerable(Of TextBoxBase)
+            Return c.Controls.Cast(Of Control).SelectMany(Function(k) If(TypeOf k Is TextBoxBase, {DirectCast(k, TextBoxBase)}, Boxes(k)))
+        End Function
     End Class
 End Namespace
