@@ -462,8 +462,11 @@ Public Class frm_FormMBP1
                         Me.dtp_Date.Checked = True
                         Me.dtp_Date.Value = CDate(WebControlCS.UtilHelper.NumberToDate(tmpDtr1(0).Item(TABLE_DATE)))
                         ' Selects the director by display text; the saved DirectorID value is the
-                        ' director id passed to GetDirectorName.
+                        ' director id passed to GetDirectorName. The notice shown is this one, so the
+                        ' selection does not start a new one (the change handler would clear it).
+                        RemoveHandler cmb_NameOfDir.SelectedIndexChanged, AddressOf cmb_NameOfDir_SelectedIndexChanged
                         Me.cmb_NameOfDir.Text = Me.GetDirectorName(CInt(UtilsStrings.NullToValue(tmpDtr1(0).Item("DirectorID"), "0")))
+                        AddHandler cmb_NameOfDir.SelectedIndexChanged, AddressOf cmb_NameOfDir_SelectedIndexChanged
                         Me.txt_DIN.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item("FlagC1"), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.txt_Address.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_INDICATE_NAME), XMLTEXTBOX_DEFAULT_LENGTH))
                     End If
