@@ -42,22 +42,22 @@ Public Class FormMBP1_CompnyList
         ''------------------------------------------------------------------>
 
         If dv IsNot Nothing Then
-            If dv.Tables("Tb_0") IsNot Nothing Then
-                If dv.Tables("Tb_0").Rows.Count > 0 Then
+            If dv.Tables("tbl_FormMBP1") IsNot Nothing Then
+                If dv.Tables("tbl_FormMBP1").Rows.Count > 0 Then
                     Dim lvSrps As ListViewItem
 
                     Dim drvAny() As DataRow
                     ' The filter is built from the integer ID, so an ID of 15 gives
-                    ' "Data_MBP1_ID=15". Only rows of table Tb_0 that match it become list items.
-                    drvAny = dv.Tables("Tb_0").Select("Data_MBP1_ID=" & Me.Data_MBP1_ID)
+                    ' "FlagN1=15". Only rows of the notice's table that match it become list items.
+                    drvAny = dv.Tables("tbl_FormMBP1").Select("FlagN1=" & Me.Data_MBP1_ID)
 
                     If drvAny.Length > 0 Then
                         For _i As Integer = 0 To drvAny.Length - 1
-                            ' Column 0 shows the trimmed Company_ID. The shareholding text goes
+                            ' Column 0 shows the trimmed company name. The shareholding text goes
                             ' into SubItems(1), which lies under a zero-width column, so it stays
                             ' hidden but can still be read.
-                            lvSrps = lvw_FormMBP1_CompanyList.Items.Add(CStr(drvAny(_i).Item("Company_ID")).Trim)
-                            lvSrps.SubItems.Add(CStr(drvAny(_i).Item("shareholding")).Trim)
+                            lvSrps = lvw_FormMBP1_CompanyList.Items.Add(CStr(drvAny(_i).Item("NameOfCompany")).Trim)
+                            lvSrps.SubItems.Add(CStr(drvAny(_i).Item("Shareholding")).Trim)
                         Next
                     End If
                 End If

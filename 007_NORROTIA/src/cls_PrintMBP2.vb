@@ -229,9 +229,9 @@ Public Class clsPrintMBP1
                 Dim drRows() As DataRow
                 ' A missing table or an empty row set skips the detail rows entirely, leaving only
                 ' the header and footer parts of the form.
-                If Not pw_FMTableDs.Tables("") Is Nothing Then
-                    If pw_FMTableDs.Tables("").Rows.Count > 0 Then
-                        drRows = pw_FMTableDs.Tables("").Select("" & pw_FormMBP1ID)
+                If Not pw_FMTableDs.Tables("tbl_FormMBP1") Is Nothing Then
+                    If pw_FMTableDs.Tables("tbl_FormMBP1").Rows.Count > 0 Then
+                        drRows = pw_FMTableDs.Tables("tbl_FormMBP1").Select("FlagN1=" & pw_FormMBP1ID)
                         If drRows.Length > 0 Then
                             ' Rows are numbered from 1 using j + 1; with three matching rows the
                             ' serial numbers printed are 1, 2 and 3.
@@ -239,22 +239,22 @@ Public Class clsPrintMBP1
                                 If j = drRows.Count - 1 Then
                                     Dim rowPart1 As StringBuilder = pw_sb.Append("")
                                     Dim rowPart2 As StringBuilder = pw_sb.Append("" & (j + 1) & "")
-                                    Dim rowPart3 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "")
-                                    Dim rowPart4 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "")
+                                    Dim rowPart3 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item("NameOfCompany"), "") & "")
+                                    Dim rowPart4 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item("Shareholding"), "") & "")
                                     ' The value is appended only when its trimmed text is
                                     ' non-empty. IIf evaluates both arms in either case.
-                                    pw_sb.Append("" & IIf(GlobalFunctions.NullToValue(drRows(j).Item(""), "").ToString.Trim.Length > 0, GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "", "") & "")
+                                    pw_sb.Append("" & IIf(GlobalFunctions.NullToValue(drRows(j).Item("NatureOfInterest"), "").ToString.Trim.Length > 0, GlobalFunctions.NullToValue(drRows(j).Item("NatureOfInterest"), "") & "", "") & "")
                                     ' A null date value becomes "0" before CDec, so the conversion
                                     ' never receives DBNull.
-                                    Dim rowPart6 As StringBuilder = pw_sb.Append("" & UtilHelper.NumberToDate(CDec(GlobalFunctions.NullToValue(drRows(j).Item(""), "0"))) & "")
+                                    Dim rowPart6 As StringBuilder = pw_sb.Append("" & UtilHelper.NumberToDate(CDec(GlobalFunctions.NullToValue(drRows(j).Item("DateIntrstChanged"), "0"))) & "")
                                     Dim rowPart7 As StringBuilder = pw_sb.Append("")
                                 Else
                                     Dim rowPart1 As StringBuilder = pw_sb.Append("")
                                     Dim rowPart2 As StringBuilder = pw_sb.Append("" & (j + 1) & "")
-                                    Dim rowPart3 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "")
-                                    pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "")
-                                    Dim rowPart5 As StringBuilder = pw_sb.Append("" & IIf(GlobalFunctions.NullToValue(drRows(j).Item(""), "").ToString.Trim.Length > 0, GlobalFunctions.NullToValue(drRows(j).Item(""), "") & "", "") & "")
-                                    Dim rowPart6 As StringBuilder = pw_sb.Append("" & UtilHelper.NumberToDate(CDec(GlobalFunctions.NullToValue(drRows(j).Item(""), "0"))) & "")
+                                    Dim rowPart3 As StringBuilder = pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item("NameOfCompany"), "") & "")
+                                    pw_sb.Append("" & GlobalFunctions.NullToValue(drRows(j).Item("Shareholding"), "") & "")
+                                    Dim rowPart5 As StringBuilder = pw_sb.Append("" & IIf(GlobalFunctions.NullToValue(drRows(j).Item("NatureOfInterest"), "").ToString.Trim.Length > 0, GlobalFunctions.NullToValue(drRows(j).Item("NatureOfInterest"), "") & "", "") & "")
+                                    Dim rowPart6 As StringBuilder = pw_sb.Append("" & UtilHelper.NumberToDate(CDec(GlobalFunctions.NullToValue(drRows(j).Item("DateIntrstChanged"), "0"))) & "")
                                     Dim rowPart7 As StringBuilder = pw_sb.Append("")
                                 End If
                             Next

@@ -458,6 +458,7 @@ Public Class frm_FormMBP1
                 If _ds_data.Tables(XMLTABLE_FORM12_Audit).Rows.Count > 0 Then
                     Dim tmpDtr1() As DataRow = _ds_data.Tables(XMLTABLE_FORM12_Audit).Select(TABLE_MAIN_ID & " = '" & CStr(_FormMBP1_ID) & "'")
                     If tmpDtr1.Length > 0 Then
+                        _newadd = True
                         Me.txt_Place.Text = CStr(UtilsStrings.NullToValue(tmpDtr1(0).Item(TABLE_PLACE), XMLTEXTBOX_DEFAULT_LENGTH))
                         Me.dtp_Date.Checked = True
                         Me.dtp_Date.Value = CDate(WebControlCS.UtilHelper.NumberToDate(tmpDtr1(0).Item(TABLE_DATE)))

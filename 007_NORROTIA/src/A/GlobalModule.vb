@@ -55,9 +55,13 @@ Module GlobalModule
     Public SelectedResolutionIds As Dictionary(Of String, String)
     Public GlbResolutionText As String
     ''' <summary>
-    ''' Read by clsPrintMBP1 to scope the form query to the current company; it is 0 until set.
+    ''' Read by clsPrintMBP1 to scope the form query to the current company: the company worked on.
     ''' </summary>
-    Public GlbCompanyId As Integer
+    Public ReadOnly Property GlbCompanyId As Integer
+        Get
+            Return CLSCompny.c_CompId
+        End Get
+    End Property
 
     Public GlbSelectedIndex As Integer
     ''' <summary>

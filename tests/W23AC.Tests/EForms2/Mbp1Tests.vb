@@ -29,6 +29,7 @@ Namespace EForms2
             director.SelectedIndex = director.FindStringExact("Vikram Sen ")
             ' A date typed day first, as the screen's users write it.
             Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Beta Private Limited", "U12345MH2010PTC012345", "Director", "15/06/2014", Nothing, "")
+            Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Gamma LLP", "AAB-1234", "Partner", "01/04/2015", Nothing, "")
             Member(Of TextBox)(f, "txt_Place").Text = "Mumbai"
             Member(Of DateTimePicker)(f, "dtp_Date").Checked = True
             Member(Of Button)(f, "btn_save").PerformClick()
@@ -55,6 +56,37 @@ Namespace EForms2
             Dim grid = Member(Of DataGridView)(g, "grd_NoticeDetails")
             Assert.Equal("Beta Private Limited", CStr(grid.Rows(0).Cells(0).Value))
             Assert.Equal("U12345MH2010PTC012345", CStr(grid.Rows(0).Cells(1).Value))
+
+            ' The printout: the notice's companies are listed, the user ticks them and prints into a folder.
+            Member(Of Button)(g, "btn_GeneratePDF").PerformClick()
+            Pump()
+            Dim pick = Application.OpenForms.OfType(Of FormMBP1_CompnyList)().Single()
+            m_UnderTest.Add(pick)
+            For Each item As ListViewItem In Member(Of ListView)(pick, "lvw_FormMBP1_CompanyList").Items
+                item.Checked = True
+            Next
+            Dim folder = IO.Path.Combine(m_Folder, "Print")
+            IO.Directory.CreateDirectory(folder)
+            ' The folder dialog is answered as a user would: the screens' closer waits meanwhile.
+            Dim closer = DirectCast(GetType(EFormTestBase).GetField("_m_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Timer)
+            closer.Stop()
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not m_UnderTest.Contains(x)).ToList()
+                                                If d.Text = "Browse For Folder" Then XmlImport.XmlJobsTests.AnswerFileDialog(d, folder) Else d.Close()
+                                            Next
+                                        End Sub
+                answer.Start()
+                Member(Of Button)(pick, "btn_Print").PerformClick()
+                Pump()
+            End Using
+            closer.Start()
+            Dim reader As New iTextSharp.text.pdf.PdfReader(IO.Path.Combine(folder, "MBP 1-Gamma LLP.pdf"))
+            Dim page As String = Text.RegularExpressions.Regex.Replace(Text.Encoding.ASCII.GetString(reader.GetPageContent(1)), "\)-?\d+\(", "")
+            reader.Close()
+            For Each printed In {"Gamma LLP", "Beta Private Limited", "U12345MH2010PTC012345", "Director"}
+                Assert.Contains(printed, page)
+            Next
             gg_MdiMain = Nothing
         End Sub
     End Class
