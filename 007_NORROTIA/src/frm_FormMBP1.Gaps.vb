@@ -17,7 +17,12 @@ Partial Class frm_FormMBP1
     Private Function GetFormID() As Integer
         Return FinYear
     End Function
-    Private IsDemo As Object
+    ' The demo flag is the program's own (set by the registration check).
+    Private ReadOnly Property IsDemo As Boolean
+        Get
+            Return gg_IsDemo
+        End Get
+    End Property
     Private TABLE_DATE As String = "DateOfForm"
     ' The directors, under the name the MBP-1 master data holds them.
     Private TABLE_DIRECTOR_DETAILS As String = "DirectorMas"
