@@ -8,10 +8,10 @@ Namespace EForms2
         Inherits EFormTestBase
 
         <Fact>
-        Public Sub Mbp1ListsTheSingleDirectorSavesForTheYearAndShowsTheNoticeAgainThroughTheChooser()
+        Public Sub Mbp1SavesTheChosenDirectorsNoticeForTheYearAndShowsItAgainThroughTheChooser()
             Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb"))
                 con.Open()
-                Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao')", con)
+                Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao'), ('07654321', 'Vikram', 'Sen')", con)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -25,16 +25,18 @@ Namespace EForms2
             Dim f = main.MdiChildren.OfType(Of frm_FormMBP1)().Single()
             m_UnderTest.Add(f)
             Dim director = Member(Of WebControl.WebCombo)(f, "cmb_NameOfDir")
-            Assert.Equal(1, director.Items.Count)
-            Assert.Equal(0, director.SelectedIndex)
+            Assert.Equal(2, director.Items.Count)
+            director.SelectedIndex = director.FindStringExact("Vikram Sen ")
             ' A date typed day first, as the screen's users write it.
             Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Beta Private Limited", "U12345MH2010PTC012345", "Director", "15/06/2014", Nothing, "")
+            Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Gamma LLP", "AAB-1234", "Partner", "01/04/2015", Nothing, "")
             Member(Of TextBox)(f, "txt_Place").Text = "Mumbai"
             Member(Of DateTimePicker)(f, "dtp_Date").Checked = True
             Member(Of Button)(f, "btn_save").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
             Assert.Equal("20140615", Rows("SELECT DateIntrstChanged FROM tbl_FormMBP1").Rows(0)(0))
+            Assert.Equal(2023L, Rows("SELECT FYear FROM tbl_FormMBP1").Rows(0)(0))
             f.Close()
 
             launch()
@@ -42,7 +44,7 @@ Namespace EForms2
             Dim chooser = Application.OpenForms.OfType(Of frm_FormMBP1_NewOrUpdate)().Single()
             m_UnderTest.Add(chooser)
             Dim list = Member(Of ListView)(chooser, "lvw_FormMBP1_2_Data")
-            Assert.Equal("Asha - Rao - ", list.Items(0).Text)
+            Assert.Equal("Vikram - Sen - ", list.Items(0).Text)
             Assert.Equal("Mumbai", list.Items(0).SubItems(1).Text)
             list.Items(0).Selected = True
             Member(Of Button)(chooser, "btn_update").PerformClick()
@@ -50,9 +52,41 @@ Namespace EForms2
             Dim g = main.MdiChildren.OfType(Of frm_FormMBP1)().Single(Function(x) x IsNot f)
             m_UnderTest.Add(g)
             Assert.Equal("Mumbai", Member(Of TextBox)(g, "txt_Place").Text)
+            Assert.Equal("Vikram Sen ", Member(Of WebControl.WebCombo)(g, "cmb_NameOfDir").Text)
             Dim grid = Member(Of DataGridView)(g, "grd_NoticeDetails")
             Assert.Equal("Beta Private Limited", CStr(grid.Rows(0).Cells(0).Value))
             Assert.Equal("U12345MH2010PTC012345", CStr(grid.Rows(0).Cells(1).Value))
+
+            ' The printout: the notice's companies are listed, the user ticks them and prints into a folder.
+            Member(Of Button)(g, "btn_GeneratePDF").PerformClick()
+            Pump()
+            Dim pick = Application.OpenForms.OfType(Of FormMBP1_CompnyList)().Single()
+            m_UnderTest.Add(pick)
+            For Each item As ListViewItem In Member(Of ListView)(pick, "lvw_FormMBP1_CompanyList").Items
+                item.Checked = True
+            Next
+            Dim folder = IO.Path.Combine(m_Folder, "Print")
+            IO.Directory.CreateDirectory(folder)
+            ' The folder dialog is answered as a user would: the screens' closer waits meanwhile.
+            Dim closer = DirectCast(GetType(EFormTestBase).GetField("_m_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Timer)
+            closer.Stop()
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not m_UnderTest.Contains(x)).ToList()
+                                                If d.Text = "Browse For Folder" Then XmlImport.XmlJobsTests.AnswerFileDialog(d, folder) Else d.Close()
+                                            Next
+                                        End Sub
+                answer.Start()
+                Member(Of Button)(pick, "btn_Print").PerformClick()
+                Pump()
+            End Using
+            closer.Start()
+            Dim reader As New iTextSharp.text.pdf.PdfReader(IO.Path.Combine(folder, "MBP 1-Gamma LLP.pdf"))
+            Dim page As String = Text.RegularExpressions.Regex.Replace(Text.Encoding.ASCII.GetString(reader.GetPageContent(1)), "\)-?\d+\(", "")
+            reader.Close()
+            For Each printed In {"Gamma LLP", "Beta Private Limited", "U12345MH2010PTC012345", "Director"}
+                Assert.Contains(printed, page)
+            Next
             gg_MdiMain = Nothing
         End Sub
     End Class
