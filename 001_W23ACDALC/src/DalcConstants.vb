@@ -377,7 +377,7 @@ Friend NotInheritable Class DBTabelCOl
     Public Const _User_Registration_Id As String = "User_Registration_Id"
     Public Const _WebProduct_Id As String = "WebProduct_Id"
     Public Const _WebProduct_LabelOrder As String = "LabelOrder"
-    Public Const _Company_Id As String = "Company_Id"
+    Public Const _Company_Id As String = "id" ' the company's id on its comaster row (GetDataCompanyDetails)
     Public Const _Contact_Person As String = "Contact_Person"
     Public Const _Login_ID As String = "Login_ID"
     Public Const _Login_DateCreated As String = "DateCreated"

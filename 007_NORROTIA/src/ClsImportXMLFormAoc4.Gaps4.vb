@@ -30,6 +30,9 @@ Partial Class ClsImportXMLFormAoc4
         ' One argument: the value as trimmed text. With "YYYY": the year of a date, or of a text
         ' that starts with four digits.
         Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value).Trim)
+        ' The filing's CIN field saying "Use Existing CorporateIdentityNumber" holds no year: the filing's own
+        ' financial year (CurrentFY) stands for it, as FunImportXML3 reads the year from it.
+        If text = "Use Existing CorporateIdentityNumber" AndAlso GetContentByTagName(TagNames.CurrentFY).Trim <> "" Then text = GetContentByTagName(TagNames.CurrentFY).Trim
         If format Is Nothing Then Return text
         If CStr(format).ToUpper = "YYYY" Then
             If IsDate(text) AndAlso text.Length > 4 Then Return CDate(text).Year
@@ -78,8 +81,10 @@ Partial Class ClsImportXMLFormAoc4
     Friend Sub FunBALSHID()
     End Sub
     ' The id of the company holding that CIN (company details list one table per company id, with
-    ' its tnm_CompanyCIN); 0 when none does.
+    ' its tnm_CompanyCIN); 0 when none does. "Use Existing CorporateIdentityNumber" stands for the CIN the
+    ' filing carries (CINNumber).
     Friend Function funcCompId(ByVal cin As Object) As Integer
+        If CStr(cin) = "Use Existing CorporateIdentityNumber" Then cin = GetContentByTagName(TagNames.CINNumber).Trim
         getCompanyDetails()
         If dsComp IsNot Nothing Then
             For Each dt As DataTable In dsComp.Tables

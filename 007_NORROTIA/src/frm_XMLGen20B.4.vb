@@ -359,6 +359,7 @@ Partial Public Class frm_XMLGen20B
         SaveGeneralInfo(LDir34_date_given, CBDir34_date_given)
         SaveGeneralInfo(LBasic_ifrs, RBBasic_ifrs)
         SaveGeneralInfo(LBasic_date, DTBasic_date)
+        SaveGeneralInfo(LNumShare_Sub, TX_NumShare_Sub)
 
         'Save Table Audit_Details 
         SaveAuditDetails()

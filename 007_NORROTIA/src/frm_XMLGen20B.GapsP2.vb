@@ -38,6 +38,7 @@ Partial Public Class frm_XMLGen20B
     Friend WithEvents RBBasic_ifrs As New TextBox
     Friend WithEvents LBasic_date As New Label
     Friend WithEvents DTBasic_date As New TextBox
+    Friend WithEvents LNumShare_Sub As New Label
     ' The company worked on, whose database the save writes to.
     Private ReadOnly Property strConnectionString As Integer
         Get

@@ -105,6 +105,7 @@ Partial Public Class frm_XMLGen20B
         Next
         p_ds31 = New W23ACBLL.Dir_Detail20B_BLL().GetData(FY, CLSCompny.c_CompId)
         If p_ds31.Tables(clsEnFieldValue.TBL) Is Nothing Then Exit Sub
+        isConfirm = p_ds31.Tables(clsEnFieldValue.TBL).Rows.Count > 0 ' saved for the year: Generate may run
         For Each entry As KeyValuePair(Of Label, Control) In m_Entries
             If TypeOf entry.Value Is DateTimePicker Then
                 p_SetFieldDate(entry.Key, CType(entry.Value, DateTimePicker))

@@ -110,9 +110,10 @@ Public Class frm_multi_import
                 ' Cleared per file so a message from the previous row can't colour this one.
                 m_result = ""
                 lsvItem.SubItems(2).Text = "Scanning"
-                ' FormType is tested before fi:class, and the first match picks the only importer
-                ' run; if none matches, m_result stays "" and the row ends as Failed.
-                If GetDataXML("FormType") = "FORM_AOC_4" Then
+                ' FormType (or, for AOC-4, Samples as the single import reads it) is tested before
+                ' fi:class, and the first match picks the only importer run; if none matches,
+                ' m_result stays "" and the row ends as Failed.
+                If GetDataXML("FormType") = "FORM_AOC_4" OrElse GetDataXML("Samples") = "Form AOC-4" Then
                     objImportForm = New ClsImportXMLFormAoc4()
                     objImportForm.ImportFormAoc_4(DocXML, m_result)
                     objImportForm = Nothing

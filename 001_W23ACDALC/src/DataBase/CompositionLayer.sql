@@ -5374,7 +5374,8 @@ CREATE VIEW [MGT7Data] AS
 -- Children 1 opens the element ElementName, 2 closes it, 3 writes it with the value DataType 2 takes from
 -- Form20BData (the row whose Seq is SchemeName), shown by WidthPattern (3 text): the company, the year and
 -- the share capital totals saved for the year on the MGT-7 share capital screen, then the entries saved on
--- the Form 20B screen for the year (by the element name each is saved under; 5 a date).
+-- the Form 20B screen for the year (by the element name each is saved under; 5 a date, 6 a whole number), and
+-- the director chosen in its directors' grid.
 INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
   ('Form20B', '1', NULL, NULL, NULL, NULL, 1),
   ('CIN', '3', '2', 'Form20BData', 'CIN', '3', 2),
@@ -5405,12 +5406,26 @@ INSERT INTO [MasterDetail_20B] ([ElementName], [Children], [DataType], [MasterNa
   ('Dir37_general_manager', '3', '2', 'Form20BData', 'Dir37_general_manager', '3', 27),
   ('Dir38_1_name_of_director_person_authorized', '3', '2', 'Form20BData', 'Dir38_1_name_of_director_person_authorized', '3', 28),
   ('Dir38_2_designation_of_director_person_authorized', '3', '2', 'Form20BData', 'Dir38_2_designation_of_director_person_authorized', '3', 29),
-  ('Form20B', '2', NULL, NULL, NULL, NULL, 30);
+  ('DirectorDetails', '1', NULL, NULL, NULL, NULL, 30),
+  ('DIN', '3', '2', 'Form20BData', 'Dir_DIN', '3', 31),
+  ('DirectorName', '3', '2', 'Form20BData', 'Dir_name', '3', 32),
+  ('ReportApprovedOn', '3', '2', 'Form20BData', 'Dir_report_approved_on', '5', 33),
+  ('DateOfSigning', '3', '2', 'Form20BData', 'Dir_date_of_signing', '5', 34),
+  ('NumberOfShares', '3', '2', 'Form20BData', 'Dir_number_of_shares', '6', 35),
+  ('PerCent', '3', '2', 'Form20BData', 'Dir_per_cent', '3', 36),
+  ('DirectorDetails', '2', NULL, NULL, NULL, NULL, 37),
+  ('Form20B', '2', NULL, NULL, NULL, NULL, 38);
 -- The values the Form 20B XML writes (read as Form20BData for the company and year): those the MGT-7 XML
 -- writes (MGT7Data) and the values saved on the Form 20B screen for the year (A20AC_GENM by element name; a
--- date left unticked is saved empty and has none).
+-- date left unticked is saved empty and has none), and the fields of each director chosen in its grid (A20AC_DETD).
 CREATE VIEW [Form20BData] AS SELECT [CompanyId], [Fyear], [Prefix] AS [Seq], [DataValue] AS [Data] FROM [MGT7Data]
-  UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], NULLIF([Data], '') FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> '';
+  UNION ALL SELECT NULL, CAST([Fyear] AS INTEGER), [Elementname], NULLIF([Data], '') FROM [A20AC_GENM] WHERE IFNULL([Elementname], '') <> ''
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_DIN', m.[DIN] FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5'
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_name', trim(IFNULL(m.[FName], '') || ' ' || IFNULL(m.[LName], '')) FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5'
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_report_approved_on', d.[DateOfApp] FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5'
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_date_of_signing', d.[DateOfsigning] FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5'
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_number_of_shares', d.[Num_EShare] FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5'
+  UNION ALL SELECT NULL, d.[Fyear], 'Dir_per_cent', d.[Per_Cent] FROM [A20AC_DETD] d INNER JOIN [DirectorMast] m ON m.[ID] = d.[DirectorMasterId] WHERE d.[Detail_Type] = 'Dir20-5';
 -- The Form 17 (CHG-4) XML layout that cls_GenerateXML_FormCHG4 walks in table order: ATTRIBUTE_ID 1 opens
 -- the element ATTRIBUTE_VAL, 2 closes it, 3 writes it with the value saved on the screen under the label
 -- name Form17VariableName (XBRL_ELEMENT_TYPE 1, read from Form17_CHG4; Form17VariableType 2 text, 4 date).

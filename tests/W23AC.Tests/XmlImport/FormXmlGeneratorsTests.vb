@@ -184,7 +184,23 @@ Namespace XmlImport
             Pump(800)
             Assert.True(m_Messages.Contains("Record saved successfully."), String.Join("|", m_Messages))
             Assert.Equal("Asha Rao", XmlJobsTests.Rows("SELECT Data FROM A20AC_GENM WHERE Elementname = 'Basic_name_of_director_person_authorized'").Rows(0)(0))
-            ' Generate fills the Form 20B template (beside the exe) with its XML, into the file the user names.
+
+            ' Reopened as M6:298 opens it: the saved entries and the chosen director come back.
+            frm = New frm_XMLGen20B
+            m_UnderTest.Add(frm)
+            frm.SendOption("AOC1")
+            frm.Show()
+            Pump()
+            Assert.Equal("Asha Rao", Field(Of TextBox)(frm, "TXBasic_name_of_director_person_authorized").Text)
+            Assert.Equal("None", Field(Of TextBox)(frm, "CBDir37").Text)
+            Assert.True(Field(Of CheckBox)(frm, "CBDir35").Checked)
+            Assert.False(Field(Of CheckBox)(frm, "CBasic_report_approved").Checked)
+            director = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(0)
+            Assert.Equal(True, director.Cells(0).Value)
+            Assert.Equal(approved, director.Cells(3).Value)
+            Assert.Equal("100", director.Cells(5).Value.ToString)
+            Assert.Equal("1000", Field(Of TextBox)(frm, "TX_NumShare_Sub").Text)
+            ' Generate on the reopened screen fills the Form 20B template (beside the exe) with its XML, into the file the user names.
             Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Template"))
             IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Template", "Form 20B.pdf"), Path.Combine(Application.StartupPath, "Template", "Form 20B.pdf"), True)
             m_SaveAs = Path.Combine(m_Folder, "Form20B.pdf")
@@ -202,22 +218,15 @@ Namespace XmlImport
             Assert.Equal("Asha Rao", xml.Element("Basic_name_of_director_person_authorized").Value)
             Assert.Equal(approved.ToString("yyyy-MM-dd"), xml.Element("Basic_report_approved_on").Value)
             Assert.Equal("None", xml.Element("Dir37_general_manager").Value)
+            ' And the director chosen in the grid.
+            Assert.Equal("Asha Rao|100|" & approved.ToString("yyyy-MM-dd"), String.Join("|", {"DirectorName", "NumberOfShares", "ReportApprovedOn"}.Select(Function(n) xml.Element("DirectorDetails").Element(n).Value)))
             If Not frm.IsDisposed Then frm.Close() ' (it closes itself once the PDF viewer opens)
-
-            ' Reopened as M6:298 opens it: the saved entries and the chosen director come back.
             frm = New frm_XMLGen20B
             m_UnderTest.Add(frm)
             frm.SendOption("AOC1")
             frm.Show()
             Pump()
-            Assert.Equal("Asha Rao", Field(Of TextBox)(frm, "TXBasic_name_of_director_person_authorized").Text)
-            Assert.Equal("None", Field(Of TextBox)(frm, "CBDir37").Text)
-            Assert.True(Field(Of CheckBox)(frm, "CBDir35").Checked)
-            Assert.False(Field(Of CheckBox)(frm, "CBasic_report_approved").Checked)
             director = Field(Of DataGridView)(frm, "DG_Basic_Info").Rows(0)
-            Assert.Equal(True, director.Cells(0).Value)
-            Assert.Equal(approved, director.Cells(3).Value)
-            Assert.Equal("100", director.Cells(5).Value.ToString)
             ' Saved again with the other director chosen instead: the entries are updated, not added, and the first one's row goes.
             Dim saved = XmlJobsTests.Rows("SELECT * FROM A20AC_GENM").Rows.Count
             director.Cells(0).Value = False

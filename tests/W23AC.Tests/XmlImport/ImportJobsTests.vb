@@ -41,7 +41,9 @@ Namespace XmlImport
         <Fact>
         Public Sub MultiFileImportImportsTheTickedFilesAndMarksTheirRows()
             StartMcaHost()
-            Dim list = ImportMany(Fixture("AOC4.xml"))
+            ' An AOC-4 file as the single import takes it: known by its Samples, with no FormType.
+            File.WriteAllText(Path.Combine(m_Folder, "AOC4.xml"), File.ReadAllText(Fixture("AOC4.xml")).Replace("<FormType>FORM_AOC_4</FormType>", ""))
+            Dim list = ImportMany(Path.Combine(m_Folder, "AOC4.xml"))
             Assert.True(list.Items(0).SubItems(3).Text = "Data Imported Successfully.", String.Join("|", m_Messages))
             Assert.Equal(Drawing.Color.LightGreen, list.Items(0).BackColor)
             Assert.Equal("2023-03-31", Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'").Rows(0)(0))

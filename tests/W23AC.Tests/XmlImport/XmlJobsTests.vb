@@ -417,6 +417,12 @@ Namespace XmlImport
             Assert.Equal("Provided this year", qualis.Rows(1)(1))
             Assert.Equal("1", CStr(Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'MeetingHeld'").Rows(0)(0)))
             Assert.Contains("Successfully imported", m_Messages)
+            ' The same file again finds that company: nothing is made or saved twice; the filing's year (CurrentFY 2023 is 2022-23) holds it.
+            m_PickFile = Fixture("AOC4.xml")
+            objImport.ImportSingle_MGT7_Aoc4()
+            Pump(300)
+            Assert.True(Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Equal("2022", String.Join("|", Rows("SELECT Fyear FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
         End Sub
     End Class
 End Namespace
