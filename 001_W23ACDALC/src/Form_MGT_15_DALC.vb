@@ -44,9 +44,8 @@ Public Class Form_MGT_15_DALC
     ''' <summary>
     ''' Saves a list of FormNo15 records in one transaction: Id 0 inserts, any other Id updates, and
     ''' each success sets MSG0017. The first failure sets MSG0008 and stops the loop, and the
-    ''' Finally block then rolls back every row. On commit it returns ind, the ID fetched after the
-    ''' last insert; a batch of updates leaves ind at 0, so a successful update of record 4 returns
-    ''' 0, the same as a rollback.
+    ''' Finally block then rolls back every row. On commit it returns ind, the ID of the last row
+    ''' written: fetched after an insert, the row's own Id after an update.
     ''' </summary>
     Public Function Insert(ByVal alist_Master_Form_Mgt15 As ArrayList, ByRef Webexeption As BrasatiaException.BrasatiaException) As Integer
         Dim Cmd As OleDb.OleDbCommand
@@ -90,8 +89,7 @@ Public Class Form_MGT_15_DALC
                                     If DatabaseSetup.GetUpdateQuery(mgt_15, Cmd, DatabaseSetup.tblmgt_15) = True Then
 
                                         If con.ExecuteNonQuery(Cmd) > 0 Then 'Execute Command
-                                            ' Updates set the success message but leave ind
-                                            ' untouched.
+                                            ind = CInt(mgt_15.Id)
                                             Me.Webexeption.Message = Messages.MSG0017
                                         Else
                                             Me.Webexeption.Message = Messages.MSG0008

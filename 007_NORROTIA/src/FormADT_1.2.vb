@@ -60,6 +60,8 @@ Partial Public Class FormADT_1
         SaveFormADT_1Data(lbl48, txtbox47)
         SaveFormADT_1Data(lbl50, txtbox49b)
         SaveFormADT_1Data(lbl52, CMB50)
+        SaveFormADT_1Data(lblTxtBdA, rtxt_TxtBdA)
+        SaveFormADT_1Data(lblaieA, cboaieA)
     End Sub
 
     ''' <summary>
@@ -88,6 +90,8 @@ Partial Public Class FormADT_1
                     GetFormADT_1Data(lbl48, txtbox47)
                     GetFormADT_1Data(lbl50, txtbox49b)
                     GetFormADT_1Data(lbl52, CMB50)
+                    GetFormADT_1Data(lblTxtBdA, rtxt_TxtBdA)
+                    GetFormADT_1Data(lblaieA, cboaieA)
                 End If
             End If
         End If

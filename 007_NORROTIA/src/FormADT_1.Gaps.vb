@@ -100,6 +100,9 @@ Partial Class FormADT_1
     Friend lbl50 As New Label With {.Tag = "lbl50"}
     Friend txtbox49b As New TextBox
     Friend lbl52 As New Label With {.Tag = "lbl52"}
+    ' The explanation and the AIE option the save's check asks for, each saved under its label's Tag.
+    Friend lblTxtBdA As New Label With {.Tag = "lblTxtBdA", .Text = "Explanations"}
+    Friend lblaieA As New Label With {.Tag = "lblaieA", .Text = "AIE option"}
     Friend ReadOnly Property sys_GetLongYear As Integer
         Get
             Return FinYear
@@ -226,13 +229,12 @@ Partial Class FormADT_1
         Next
         chk_Asociatia.Text = "Association" : chk_Asociatia.SetBounds(400, 275, 200, 22)
         cbo_aie.Text = "AIE (section A)" : cbo_aie.SetBounds(620, 275, 200, 22)
-        Dim explanations As New Label With {.Text = "Explanations"}, optionLabel As New Label With {.Text = "AIE option"}
-        explanations.SetBounds(400, 308, 90, 20) : rtxt_TxtBdA.SetBounds(500, 305, 600, 22)
-        optionLabel.SetBounds(400, 338, 90, 20) : cboaieA.SetBounds(500, 335, 600, 22)
+        lblTxtBdA.SetBounds(400, 308, 90, 20) : rtxt_TxtBdA.SetBounds(500, 305, 600, 22)
+        lblaieA.SetBounds(400, 338, 90, 20) : cboaieA.SetBounds(500, 335, 600, 22)
         adt1_cmdInsert.Text = "Save" : adt1_cmdInsert.SetBounds(12, 440, 90, 28)
         adt1_cmdCancel.Text = "Close" : adt1_cmdCancel.SetBounds(112, 440, 90, 28)
         tlb_windows.Text = "XML" : tlb_windows.SetBounds(212, 440, 90, 28)
         Btn_Checklist.Text = "Checklist" : Btn_Checklist.SetBounds(312, 440, 90, 28)
-        Controls.AddRange({grd_AuditorDetails, chk_Asociatia, cbo_aie, explanations, rtxt_TxtBdA, optionLabel, cboaieA, adt1_cmdInsert, adt1_cmdCancel, tlb_windows, Btn_Checklist})
+        Controls.AddRange({grd_AuditorDetails, chk_Asociatia, cbo_aie, lblTxtBdA, rtxt_TxtBdA, lblaieA, cboaieA, adt1_cmdInsert, adt1_cmdCancel, tlb_windows, Btn_Checklist})
     End Sub
 End Class

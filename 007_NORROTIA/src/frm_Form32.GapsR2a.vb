@@ -50,3 +50,13 @@ Partial Class frm_Form32
         End Get
     End Property
 End Class
+
+Partial Class frm_Form32
+    ' The designer gives the form's controls no place: the entries the save's checks and the save read
+    ' (validatedata, form32Data) are set beside their names, under Save, Close and the DIR-12 checklist.
+    Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        WebUtil.PlaceRows(Me, {New Control() {btn_save, btn_Close, btnChkToolDir}, New Control() {rbtn_ADWithDIN, rbtn_CDWithDIN},
+            New Control() {txt_ResoNum}, New Control() {chk_DOF}, New Control() {cmb_DigiSignedBy}, New Control() {cmb_CertifiedBy},
+            New Control() {dgv_Dirsdetails}, New Control() {dgv_AddDirsdetails}})
+    End Sub
+End Class

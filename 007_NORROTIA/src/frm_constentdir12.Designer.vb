@@ -73,7 +73,7 @@ Partial Class frm_constentdir12
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Left
         Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(310, 595)
+        Me.GroupBox1.Size = New System.Drawing.Size(490, 595)
         Me.GroupBox1.TabIndex = 2
         Me.GroupBox1.TabStop = False
         '

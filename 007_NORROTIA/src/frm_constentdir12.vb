@@ -62,6 +62,7 @@ Public Class frm_constentdir12
     ''' </summary>
     Public Sub SendOption(ByVal bookmarklist As Hashtable, ByVal frmlist As ArrayList)
         rtfpath = Application.StartupPath & "\RTF\"
+        Directory.CreateDirectory(rtfpath)
 
         ' Template file name in the RTF folder that LoadReport copies and opens.
         tempfilename = "COMP22-OPE-TC.rtf"
@@ -119,10 +120,11 @@ Public Class frm_constentdir12
         Dim location1 As New System.Drawing.Point(0, 0)
         Dim location2, locationwebcombo As System.Drawing.Point
 
-        ' Inputs and their format combos take positions from two separate cursors. Both start at
-        ' (290, 18) and move down 30 pixels per field, while labels start at (0, 0) and move down
-        ' 20. The tab page scrolls automatically when controls pass its edge.
-        location2 = New System.Drawing.Point(290, 18)
+        ' Labels, inputs and their format combos take positions from three cursors, side by side
+        ' on one line per field (labels at x 0, inputs at 105, combos at 290), each moving down 30
+        ' pixels per field. The tab page scrolls automatically when controls pass its edge.
+        location1 = New System.Drawing.Point(0, 21)
+        location2 = New System.Drawing.Point(105, 18)
         locationwebcombo = New System.Drawing.Point(290, 18)
 
         Dim bmark() As String
@@ -163,7 +165,7 @@ Public Class frm_constentdir12
                         lbl_Name.Text = Displaytag
                         lbl_Name.Size = New System.Drawing.Size(100, 20)
                         TabPage2.Controls.Add(lbl_Name)
-                        location1.Y = location1.Y + 20
+                        location1.Y = location1.Y + 30
                         Count = Count + 1
 
 
@@ -233,7 +235,7 @@ Public Class frm_constentdir12
                         lbl_DateofInterview.Text = Displaytag
                         lbl_DateofInterview.Size = New System.Drawing.Size(100, 20)
                         TabPage2.Controls.Add(lbl_DateofInterview)
-                        location1.Y = location1.Y + 20
+                        location1.Y = location1.Y + 30
                         Count = Count + 1
 
                         '<Start Tag DatetimePikcer>         '
@@ -291,7 +293,7 @@ Public Class frm_constentdir12
                         lbl_DirName.Text = Displaytag
                         lbl_DirName.Size = New System.Drawing.Size(100, 20)
                         TabPage2.Controls.Add(lbl_DirName)
-                        location1.Y = location1.Y + 20
+                        location1.Y = location1.Y + 30
                         Count = Count + 1
 
                         '<End Tag Label>
@@ -355,7 +357,7 @@ Public Class frm_constentdir12
                         lbl_DateofAppointment_Dir.Text = Displaytag
                         lbl_DateofAppointment_Dir.Size = New System.Drawing.Size(100, 20)
                         TabPage2.Controls.Add(lbl_DateofAppointment_Dir)
-                        location1.Y = location1.Y + 20
+                        location1.Y = location1.Y + 30
                         Count = Count + 1
 
                         '<End Tag Label>
@@ -436,16 +438,17 @@ Public Class frm_constentdir12
     End Sub
     ''' <summary>
     ''' The template copy is made by ClsPrintRtf.LoadRptInFrm under the GUID name. The viewer opens
-    ''' it only if that file then exists in the RTF folder, and open errors are ignored, which
-    ''' leaves the viewer empty.
+    ''' it only if that file then exists in the working folder ClsPrintRtf writes
+    ''' (PrintformatXBRL\XBRLUsingRegistrationForm), and open errors are ignored, which leaves the
+    ''' viewer empty.
     ''' </summary>
     Private Sub LoadReport()
         Dim clsPrint As ClsPrintRtf
         Dim rename As String = Copy_File_Name & ".rtf"
 
-        If File.Exists(Application.StartupPath & "\RTF\" & rename) Then
+        If File.Exists(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & rename) Then
             Try
-                File.Delete(Application.StartupPath & "\RTF\" & rename)
+                File.Delete(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & rename)
             Catch ex As Exception
 
             End Try
@@ -454,11 +457,11 @@ Public Class frm_constentdir12
         clsPrint = New ClsPrintRtf
         Dim chk As Boolean = clsPrint.LoadRptInFrm(tempfilename, rename)
 
-        If File.Exists(Application.StartupPath & "\RTF\" & rename) Then
+        If File.Exists(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & rename) Then
             Try
                 PrintRTF()
                 Me.AxFramerControl1.SuspendLayout()
-                Me.AxFramerControl1.Open(Application.StartupPath & "\RTF\" & rename)
+                Me.AxFramerControl1.Open(Application.StartupPath & "\PrintformatXBRL\XBRLUsingRegistrationForm\" & rename)
                 Me.AxFramerControl1.ResumeLayout()
                 Me.TabControl1.SelectedTab = Me.TabPage2
                 AxFramerControl1.Select()

@@ -53,11 +53,15 @@ Namespace EForms1
         Protected Messages As New List(Of String)
         ''' <summary>The file the next save dialog is answered with (its name typed, then Save).</summary>
         Protected SaveAs As String
+        ''' <summary>A dialog the test works itself: True when it took the dialog.</summary>
+        Protected Drive As Func(Of Form, Boolean)
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso SaveAs IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog") Then
                     XmlImport.XmlJobsTests.AnswerFileDialog(f, SaveAs)
                     SaveAs = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso Drive IsNot Nothing AndAlso Drive(f) Then
+                    Drive = Nothing
                 ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     ' A message box keeps its text in a field of Mono's own.
                     Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)

@@ -10,22 +10,38 @@ Namespace EForms1
         Public Sub Form32SaveRunsItsChecksFirst()
             Launch(Main, "Form32_CheckORadd")
             Dim frm = Opened(Of frm_Form32)()
+            AssertPlaced(Field(Of TextBox)(frm, "txt_ResoNum")).Text = "R-12"
             ' Save with no director ticked: the form's check answers, once, and nothing is written.
             Messages.Clear()
-            Field(Of Button)(frm, "btn_save").PerformClick()
-            Pump()
+            Press(Field(Of Button)(frm, "btn_save"))
             Assert.Single(Messages)
             Assert.Equal(0, Query("SELECT * FROM Form32").Rows.Count)
+
+            ' Its DIR-12 checklist: the consent letter's typed name goes into the document written.
+            CopyShipped("WordForm", "PrintformatXBRL")
+            Drive = Function(d)
+                        If Not TypeOf d Is Frm_chklistdir Then Return False
+                        m_UnderTest.Add(d)
+                        Field(Of CheckBox)(d, "Chk_2").Checked = True
+                        Press(Field(Of Button)(d, "btn_print"))
+                        Return True
+                    End Function
+            Messages.Clear()
+            Press(Field(Of Button)(frm, "btnChkToolDir"))
+            Assert.DoesNotContain(Messages, Function(m) m.Contains("Template"))
+            Dim consent = Opened(Of frm_constentdir12)()
+            Dim page = Field(Of TabPage)(consent, "TabPage2")
+            AssertPlaced(page.Controls.OfType(Of TextBox)().Single(Function(t) CStr(t.Tag) = "DirectorName;")).Text = "ravi kumar"
+            page.Controls.OfType(Of WebControl.WebCombo)().Single(Function(c) CStr(c.Tag) = "txt_frmreport").SelectedIndex = 0
+            Dim written = IO.Path.Combine(m_Folder, "Forms12.doc")
+            SaveAs = written
+            Press(Field(Of Button)(consent, "btn_print"))
+            Assert.Contains("RAVI KUMAR", IO.File.ReadAllText(written))
         End Sub
 
         <Fact>
         Public Sub DIR12ChecklistOpensTheTickedDocumentFromItsTemplate()
-            ' The templates ship beside the exe, which under the test runner is the runner's folder.
-            Dim shipped = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WordForm")
-            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "WordForm"))
-            For Each f In IO.Directory.GetFiles(shipped)
-                IO.File.Copy(f, IO.Path.Combine(Application.StartupPath, "WordForm", IO.Path.GetFileName(f)), True)
-            Next
+            CopyShipped("WordForm")
             Dim chk As New Frm_chklistdir
             m_UnderTest.Add(chk)
             chk.Show()
@@ -56,6 +72,16 @@ Namespace EForms1
             page = Field(Of TabPage)(consent, "TabPage2")
             Assert.Contains("Director name", page.Controls.OfType(Of Label)().Select(Function(l) l.Text))
             Assert.Contains("DirectorName;", page.Controls.OfType(Of TextBox)().Select(Function(t) CStr(t.Tag)))
+        End Sub
+
+        ''' <summary>The templates ship beside the exe, which under the test runner is the runner's folder.</summary>
+        Private Shared Sub CopyShipped(ParamArray folders As String())
+            For Each folder In folders
+                IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, folder))
+                For Each f In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
+                    IO.File.Copy(f, IO.Path.Combine(Application.StartupPath, folder, IO.Path.GetFileName(f)), True)
+                Next
+            Next
         End Sub
     End Class
 End Namespace

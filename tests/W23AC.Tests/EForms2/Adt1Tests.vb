@@ -78,6 +78,9 @@ Namespace EForms2
             Dim shown = Member(Of DataGridView)(g, "grd_AuditorDetails")
             Assert.Equal(1L, CLng(shown.Rows(0).Cells(1).Value))
             Assert.Equal(New Date(2028, 3, 31), CDate(shown.Rows(0).Cells(3).Value))
+            ' The explanation and the option the save's check asks for come back with the answers.
+            Assert.Equal("Appointed at the AGM", Member(Of TextBox)(g, "rtxt_TxtBdA").Text)
+            Assert.Equal("A", Member(Of TextBox)(g, "cboaieA").Text)
 
             Dim folder = Path.Combine(Application.StartupPath, "XBRLOutput")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)

@@ -47,6 +47,12 @@ Namespace EForms2
             Assert.Equal(New Date(2023, 10, 2), Field(Of DateTimePicker)(g, "dtp_EndDate").Value.Date)
             Assert.True(Field(Of RadioButton)(g, "Reb_AGM_No").Checked)
             Assert.Equal("Txt_Com text", Field(Of TextBox)(g, "Txt_Com").Text)
+            ' A second save updates the rows it read back, and says it saved.
+            Field(Of TextBox)(g, "txt_VenueCompany").Text = "Pune"
+            m_Closed.Clear()
+            Field(Of Button)(g, "btn_save").PerformClick()
+            Assert.Equal(": Record saved successfully.", Assert.Single(m_Closed))
+            Assert.Equal("Pune", Assert.Single(Rows("SELECT ElementName FROM Form_MGT_15 WHERE DataInput = 'lblAnnualMe'").Rows.Cast(Of Data.DataRow)())(0))
             Dim folder = Path.Combine(Application.StartupPath, "Temp_Form", "MGT15")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
             ' Its XML structure is read under hidden names, so the file holds what they give.
