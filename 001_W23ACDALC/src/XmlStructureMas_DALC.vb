@@ -679,11 +679,11 @@ Public Class XmlStructureMas_DALC
 
                 cmd = New Data.OleDb.OleDbCommand
 
-                ' Reads MasterDetail_MGT15 under the name XMLStructureMas_MGT15, following the
-                ' single-query pattern.
+                ' Reads MasterDetail_MGT15 under the name the BLL hands on (TempData_form_Mgt15),
+                ' following the single-query pattern.
                 arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_MGT15 ")
 
-                arrcol.Add("XMLStructureMas_MGT15")
+                arrcol.Add("TempData_form_Mgt15")
 
 
                 cmd.CommandType = CommandType.Text

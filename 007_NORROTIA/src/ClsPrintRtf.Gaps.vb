@@ -2,15 +2,17 @@
 ' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
 ' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
 Partial Class ClsPrintRtf
-    Friend Const BookMark_Pretext As String = ""
+    ' The code of the numbered rows a template fills with the company's name (CompanyName2, 3, ...).
+    Friend Const BookMark_Pretext As String = "CompanyName"
     Friend Const CADD1 As String = ""
     Friend Const cADT1D As String = ""
     Friend Const cCmpMas As String = ""
     Friend Const cForm18_Roc As String = ""
     Friend CmpAddress_Pretext As Object
     Friend dbnameno As Object
+    ' The period worked in: the financial year worked on, April to March.
     Friend Function GetWorkingPeriod() As Object
-        Return Nothing
+        Return "01/04/" & FinYear & " to 31/03/" & (FinYear + 1)
     End Function
     Friend Function GetYearNo() As Integer
         ' The financial year worked on.
@@ -59,5 +61,10 @@ Partial Class ClsPrintRtf
         End Get
     End Property
     Friend Const Sup_17_Director_Pretext As String = ""
-    Friend wqstr_CmpName As Object
+    ' The name of the company worked on.
+    Friend ReadOnly Property wqstr_CmpName As Object
+        Get
+            Return CLSCompny.c_CoName
+        End Get
+    End Property
 End Class

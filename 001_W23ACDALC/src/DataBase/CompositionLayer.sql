@@ -5540,6 +5540,26 @@ INSERT INTO [MasterDetail_MGT14] ([ElementName], [Children], [DataType], [Master
   ('DataInput18', '2', '1', 'tblForm23', 'DataInput18', '1', 11),
   ('FormMGT14', '1', NULL, NULL, NULL, NULL, 12),
   ('iXBRL', '1', NULL, NULL, NULL, NULL, 13);
+-- MGT-15's XML: an element for each answer its screen saves, named by its key (cls_GenerateXML_FormMGT15).
+INSERT INTO [MasterDetail_MGT15] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
+  ('FormMGT15', '0', NULL, NULL, NULL, NULL, 1),
+  ('bl_DateAnuMeeting', '2', '1', 'Form_MGT_15', 'bl_DateAnuMeeting', '3', 2),
+  ('lblStartDate', '2', '1', 'Form_MGT_15', 'lblStartDate', '1', 3),
+  ('lblEnddate', '2', '1', 'Form_MGT_15', 'lblEnddate', '1', 4),
+  ('lblAnnualMe', '2', '1', 'Form_MGT_15', 'lblAnnualMe', '1', 5),
+  ('LblDay', '2', '1', 'Form_MGT_15', 'LblDay', '1', 6),
+  ('lblName', '2', '1', 'Form_MGT_15', 'lblName', '1', 7),
+  ('lblchName', '2', '1', 'Form_MGT_15', 'lblchName', '1', 8),
+  ('lblMemberatt', '2', '1', 'Form_MGT_15', 'lblMemberatt', '1', 9),
+  ('lblwetherquo', '2', '1', 'Form_MGT_15', 'lblwetherquo', '1', 10),
+  ('lblBuss', '2', '1', 'Form_MGT_15', 'lblBuss', '1', 11),
+  ('lbl_participation', '2', '1', 'Form_MGT_15', 'lbl_participation', '1', 12),
+  ('lblrespect', '2', '1', 'Form_MGT_15', 'lblrespect', '1', 13),
+  ('lbother', '2', '1', 'Form_MGT_15', 'lbother', '1', 14),
+  ('lbl_summary', '2', '1', 'Form_MGT_15', 'lbl_summary', '1', 15),
+  ('lblcom', '2', '1', 'Form_MGT_15', 'lblcom', '1', 16),
+  ('lbl_Sign', '2', '1', 'Form_MGT_15', 'lbl_Sign', '1', 17),
+  ('FormMGT15', '1', NULL, NULL, NULL, NULL, 18);
 -- Certificate of no INC (FormNoINC): its Fill helpers find a saved answer by its tag in a TAG column.
 ALTER TABLE [Tbl_27INC] ADD COLUMN [TAG] TEXT GENERATED ALWAYS AS ([TagValue]) VIRTUAL;
 -- The date the registers' period filters read: MBP-3 (MBP_3_DALC.GetData: symd) lists the investments made in

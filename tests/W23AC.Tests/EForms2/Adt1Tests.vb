@@ -101,6 +101,7 @@ Namespace EForms2
                     File.Copy(t, Path.Combine(Application.StartupPath, folder, Path.GetFileName(t)), True)
                 Next
             Next
+            CLSCompny.c_CoName = "R K Textiles Ltd"
             Dim checklist As New Frm_chklist
             m_UnderTest.Add(checklist)
             checklist.Show()
@@ -118,7 +119,9 @@ Namespace EForms2
             Dim filled = Directory.GetFiles(Application.StartupPath, "*.PDF")
             Assert.Equal(before + 1, filled.Length)
             Dim newest = filled.OrderByDescending(Function(x) File.GetLastWriteTime(x)).First()
-            Assert.Contains("CompanyName", File.ReadAllText(newest))
+            ' It carries the values of its rows: the company worked on and its year.
+            Assert.Contains("R K Textiles Ltd", File.ReadAllText(newest))
+            Assert.Contains("01/04/2023 to 31/03/2024", File.ReadAllText(newest))
             File.Delete(newest)
         End Sub
 

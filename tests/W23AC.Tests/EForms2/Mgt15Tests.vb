@@ -55,10 +55,14 @@ Namespace EForms2
             Assert.Equal("Pune", Assert.Single(Rows("SELECT ElementName FROM Form_MGT_15 WHERE DataInput = 'lblAnnualMe'").Rows.Cast(Of Data.DataRow)())(0))
             Dim folder = Path.Combine(Application.StartupPath, "Temp_Form", "MGT15")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
-            ' Its XML structure is read under hidden names, so the file holds what they give.
+            ' Its XML holds each answer under its key, as saved for the year.
             Field(Of Button)(g, "btn_GeneratePDF").PerformClick()
             Assert.Equal(before + 1, Directory.GetFiles(folder).Length)
             For Each w In Directory.GetFiles(folder).OrderByDescending(Function(x) File.GetLastWriteTime(x)).Take(1)
+                Dim xml = Global.System.Xml.Linq.XDocument.Load(w).Root
+                Assert.Equal("Pune", xml.Element("lblAnnualMe").Value)
+                Assert.Equal("2023-09-30", xml.Element("bl_DateAnuMeeting").Value)
+                Assert.Equal("Txt_Com text", xml.Element("lblcom").Value)
                 File.Delete(w)
             Next
         End Sub
