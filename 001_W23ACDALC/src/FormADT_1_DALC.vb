@@ -269,11 +269,12 @@ Public Class FormADT_1_DALC
                                             Dim intdelrows As Integer
                                             query = New OleDb.OleDbCommand
 
-                                            ' All auditor rows of this master are removed inside
-                                            ' the transaction before the list is written again.
+                                            ' All tenure rows of this master are removed inside
+                                            ' the transaction before each auditor below writes its
+                                            ' own again (the auditor rows are updated by their Id).
                                             ' The count in intdelrows is not checked, so a master
-                                            ' with no auditors still passes this step.
-                                            tablename = "Delete From ADT1_AuditorDetails  where MasterID= " & Maxid
+                                            ' with no tenure rows still passes this step.
+                                            tablename = "Delete From AudTenureDetaisADT1  where MasterID= " & Maxid
                                             query.CommandType = CommandType.Text
                                             query.CommandText = tablename.ToString
                                             intdelrows = objcon.ExecuteNonQuery(query)

@@ -78,9 +78,17 @@ Namespace EForms2
             Dim shown = Member(Of DataGridView)(g, "grd_AuditorDetails")
             Assert.Equal(1L, CLng(shown.Rows(0).Cells(1).Value))
             Assert.Equal(New Date(2028, 3, 31), CDate(shown.Rows(0).Cells(3).Value))
-            ' The explanation and the option the save's check asks for come back with the answers.
+            ' The explanation and the option the save's check asks for come back, so a second save passes
+            ' it and updates the filing.
             Assert.Equal("Appointed at the AGM", Member(Of TextBox)(g, "rtxt_TxtBdA").Text)
             Assert.Equal("A", Member(Of TextBox)(g, "cboaieA").Text)
+            Member(Of CheckBox)(g, "chk_Asociatia").Checked = True
+            Member(Of CheckBox)(g, "cbo_aie").Checked = True
+            m_Closed.Clear()
+            Member(Of Button)(g, "adt1_cmdInsert").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
+            Assert.Equal(1, Rows("SELECT * FROM ADT1_AuditorDetails").Rows.Count)
 
             Dim folder = Path.Combine(Application.StartupPath, "XBRLOutput")
             Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
@@ -123,6 +131,7 @@ Namespace EForms2
             Assert.Contains("R K Textiles Ltd", File.ReadAllText(newest))
             Assert.Contains("01/04/2023 to 31/03/2024", File.ReadAllText(newest))
             File.Delete(newest)
+            CLSCompny.c_CoName = ""
         End Sub
 
         <Fact>

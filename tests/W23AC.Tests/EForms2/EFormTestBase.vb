@@ -41,9 +41,13 @@ Namespace EForms2
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
+        ''' <summary>A dialog the test works itself: True when it took the dialog.</summary>
+        Protected Drive As Func(Of Form, Boolean)
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not m_UnderTest.Contains(f) AndAlso f.Modal Then
+                If Not m_UnderTest.Contains(f) AndAlso f.Modal AndAlso Drive IsNot Nothing AndAlso Drive(f) Then
+                    Drive = Nothing
+                ElseIf Not m_UnderTest.Contains(f) AndAlso f.Modal Then
                     m_Closed.Add(f.Text & ": " & MessageText(f))
                     If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If

@@ -53,16 +53,24 @@ Namespace EForms2
             Field(Of Button)(g, "btn_save").PerformClick()
             Assert.Equal(": Record saved successfully.", Assert.Single(m_Closed))
             Assert.Equal("Pune", Assert.Single(Rows("SELECT ElementName FROM Form_MGT_15 WHERE DataInput = 'lblAnnualMe'").Rows.Cast(Of Data.DataRow)())(0))
+            ' Generate writes its XML under Temp_Form\MGT15 (each answer under its key, as saved for the
+            ' year), then fills the MGT-14 template (beside the exe) with it, saved where the user says.
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XIV_TemplateForm_MGT-14_GL_Bus_Form_4_4.pdf"), Path.Combine(Application.StartupPath, "XIV_TemplateForm_MGT-14_GL_Bus_Form_4_4.pdf"), True)
             Dim folder = Path.Combine(Application.StartupPath, "Temp_Form", "MGT15")
-            Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder).Length, 0)
-            ' Its XML holds each answer under its key, as saved for the year.
+            Dim pdf = Path.Combine(m_Folder, "Form_MGT_15.pdf"), xml As Global.System.Xml.Linq.XElement = Nothing
+            Drive = Function(d)
+                        If Not d.GetType().FullName.Contains("CommonDialog") Then Return False
+                        xml = Global.System.Xml.Linq.XDocument.Load(Directory.GetFiles(folder).OrderByDescending(Function(x) File.GetLastWriteTime(x)).First()).Root
+                        XmlImport.XmlJobsTests.AnswerFileDialog(d, pdf)
+                        Return True
+                    End Function
             Field(Of Button)(g, "btn_GeneratePDF").PerformClick()
-            Assert.Equal(before + 1, Directory.GetFiles(folder).Length)
-            For Each w In Directory.GetFiles(folder).OrderByDescending(Function(x) File.GetLastWriteTime(x)).Take(1)
-                Dim xml = Global.System.Xml.Linq.XDocument.Load(w).Root
-                Assert.Equal("Pune", xml.Element("lblAnnualMe").Value)
-                Assert.Equal("2023-09-30", xml.Element("bl_DateAnuMeeting").Value)
-                Assert.Equal("Txt_Com text", xml.Element("lblcom").Value)
+            Pump(2000)
+            Assert.Equal("Pune", xml.Element("lblAnnualMe").Value)
+            Assert.Equal("2023-09-30", xml.Element("bl_DateAnuMeeting").Value)
+            Assert.Equal("Txt_Com text", xml.Element("lblcom").Value)
+            Assert.StartsWith("%PDF", File.ReadAllText(pdf))
+            For Each w In Directory.GetFiles(folder)
                 File.Delete(w)
             Next
         End Sub

@@ -69,7 +69,7 @@ Namespace XmlImport
             If all.OfType(Of TreeView)().Any() Then
                 DirectCast(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FolderBrowserDialog).SelectedPath = path
             Else
-                all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.")).Text = path
+                all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*.") AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
             End If
             all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "OK" OrElse b.Text = "Save").PerformClick()
         End Sub
