@@ -140,7 +140,7 @@ Partial Class frm_constentdir12
         Me.GroupBox2.Controls.Add(Me.chk_sign)
         Me.GroupBox2.Controls.Add(Me.rbn_PDF)
         Me.GroupBox2.Controls.Add(Me.rbn_word)
-        Me.GroupBox2.Location = New System.Drawing.Point(4, 1)
+        Me.GroupBox2.Location = New System.Drawing.Point(358, 1)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(112, 38)
         Me.GroupBox2.TabIndex = 13
@@ -199,7 +199,7 @@ Partial Class frm_constentdir12
         Me.btn_next.Font = New System.Drawing.Font("New Century Schoolbook", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_next.Image = Global.NORROTIA.My.Resources.Resources.right
         Me.btn_next.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_next.Location = New System.Drawing.Point(239, -50)
+        Me.btn_next.Location = New System.Drawing.Point(239, 2)
         Me.btn_next.Name = "btn_next"
         Me.btn_next.Size = New System.Drawing.Size(114, 31)
         Me.btn_next.TabIndex = 7

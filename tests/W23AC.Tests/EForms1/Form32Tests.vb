@@ -35,6 +35,7 @@ Namespace EForms1
             page.Controls.OfType(Of WebControl.WebCombo)().Single(Function(c) CStr(c.Tag) = "txt_frmreport").SelectedIndex = 0
             Dim written = IO.Path.Combine(m_Folder, "Forms12.doc")
             SaveAs = written
+            Press(Field(Of RadioButton)(consent, "rbn_word"))
             Press(Field(Of Button)(consent, "btn_print"))
             Assert.Contains("RAVI KUMAR", IO.File.ReadAllText(written))
         End Sub
