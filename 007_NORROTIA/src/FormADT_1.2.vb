@@ -62,6 +62,8 @@ Partial Public Class FormADT_1
         SaveFormADT_1Data(lbl52, CMB50)
         SaveFormADT_1Data(lblTxtBdA, rtxt_TxtBdA)
         SaveFormADT_1Data(lblaieA, cboaieA)
+        SaveFormADT_1Data(lblAsociatia, chk_Asociatia)
+        SaveFormADT_1Data(lblaie, cbo_aie)
     End Sub
 
     ''' <summary>
@@ -92,6 +94,8 @@ Partial Public Class FormADT_1
                     GetFormADT_1Data(lbl52, CMB50)
                     GetFormADT_1Data(lblTxtBdA, rtxt_TxtBdA)
                     GetFormADT_1Data(lblaieA, cboaieA)
+                    GetFormADT_1Data(lblAsociatia, chk_Asociatia)
+                    GetFormADT_1Data(lblaie, cbo_aie)
                 End If
             End If
         End If

@@ -40,6 +40,8 @@ Partial Class FormADT_1
         If TypeOf ctl Is DateTimePicker Then
             DirectCast(ctl, DateTimePicker).Checked = value <> ""
             If value <> "" Then DirectCast(ctl, DateTimePicker).Value = WebControlCS.UtilHelper.NumberToDate(value)
+        ElseIf TypeOf ctl Is CheckBox Then
+            DirectCast(ctl, CheckBox).Checked = value = "1"
         ElseIf TypeOf ctl Is WebControl.WebCombo Then
             Dim combo As WebControl.WebCombo = DirectCast(ctl, WebControl.WebCombo)
             For n As Integer = 0 To combo.ItemData.Count - 1
@@ -103,6 +105,16 @@ Partial Class FormADT_1
     ' The explanation and the AIE option the save's check asks for, each saved under its label's Tag.
     Friend lblTxtBdA As New Label With {.Tag = "lblTxtBdA", .Text = "Explanations"}
     Friend lblaieA As New Label With {.Tag = "lblaieA", .Text = "AIE option"}
+    ' The two ticks the save's check asks for (each shows its own text), saved under these keys.
+    Friend lblAsociatia As New Label With {.Tag = "lblAsociatia"}
+    Friend lblaie As New Label With {.Tag = "lblaie"}
+    Private Sub SaveFormADT_1Data(ByVal lbl As Label, ByVal chk As CheckBox)
+        _FormADT1_BLL.Data_FormADT_1.Id = Val(chk.Tag)
+        _FormADT1_BLL.Data_FormADT_1.DataInput1 = If(chk.Checked, "1", "0")
+        _FormADT1_BLL.Data_FormADT_1.TagId = lbl.Tag
+        _FormADT1_BLL.Data_FormADT_1.Fyear = eyear
+        _FormADT1_BLL.AddFormADT_1List()
+    End Sub
     Friend ReadOnly Property sys_GetLongYear As Integer
         Get
             Return FinYear

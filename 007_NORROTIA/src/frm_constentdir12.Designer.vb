@@ -142,7 +142,7 @@ Partial Class frm_constentdir12
         Me.GroupBox2.Controls.Add(Me.rbn_word)
         Me.GroupBox2.Location = New System.Drawing.Point(358, 1)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(112, 38)
+        Me.GroupBox2.Size = New System.Drawing.Size(215, 38)
         Me.GroupBox2.TabIndex = 13
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Document Print"
@@ -151,7 +151,7 @@ Partial Class frm_constentdir12
         '
         Me.chk_sign.AutoSize = True
         Me.chk_sign.Enabled = False
-        Me.chk_sign.Location = New System.Drawing.Point(95, 15)
+        Me.chk_sign.Location = New System.Drawing.Point(140, 15)
         Me.chk_sign.Name = "chk_sign"
         Me.chk_sign.Size = New System.Drawing.Size(15, 14)
         Me.chk_sign.TabIndex = 13
@@ -161,7 +161,7 @@ Partial Class frm_constentdir12
         'rbn_PDF
         '
         Me.rbn_PDF.AutoSize = True
-        Me.rbn_PDF.Location = New System.Drawing.Point(66, 15)
+        Me.rbn_PDF.Location = New System.Drawing.Point(82, 15)
         Me.rbn_PDF.Name = "rbn_PDF"
         Me.rbn_PDF.Size = New System.Drawing.Size(43, 16)
         Me.rbn_PDF.TabIndex = 12

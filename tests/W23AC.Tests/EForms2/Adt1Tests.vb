@@ -78,12 +78,11 @@ Namespace EForms2
             Dim shown = Member(Of DataGridView)(g, "grd_AuditorDetails")
             Assert.Equal(1L, CLng(shown.Rows(0).Cells(1).Value))
             Assert.Equal(New Date(2028, 3, 31), CDate(shown.Rows(0).Cells(3).Value))
-            ' The explanation and the option the save's check asks for come back, so a second save passes
-            ' it and updates the filing.
+            ' The explanation, the option and the ticks the save's check asks for come back, so a second
+            ' save passes it and updates the filing.
             Assert.Equal("Appointed at the AGM", Member(Of TextBox)(g, "rtxt_TxtBdA").Text)
             Assert.Equal("A", Member(Of TextBox)(g, "cboaieA").Text)
-            Member(Of CheckBox)(g, "chk_Asociatia").Checked = True
-            Member(Of CheckBox)(g, "cbo_aie").Checked = True
+            Assert.True(Member(Of CheckBox)(g, "chk_Asociatia").Checked AndAlso Member(Of CheckBox)(g, "cbo_aie").Checked)
             m_Closed.Clear()
             Member(Of Button)(g, "adt1_cmdInsert").PerformClick()
             Pump()
