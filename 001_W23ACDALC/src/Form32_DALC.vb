@@ -921,8 +921,8 @@ labelErr:
     End Function
 
     ''' <summary>
-    ''' Loads director detail rows into table f42dm, matched by the first characters of Designation
-    ''' rather than the whole value.
+    ''' Loads director detail rows into table DirectorMas (the name GetMasterdata reads them by),
+    ''' matched by the first characters of Designation rather than the whole value.
     ''' </summary>
     Public Function GetDataDirector() As DataSet
 
@@ -941,7 +941,7 @@ labelErr:
                 ' Eight characters is the length of both 'Director' and 'Chairman', so
                 ' designations that begin with either word are selected.
                 i = tableNames.Add("select * from Form32_DirDtls where (SUBSTRING(Designation,1,8)='Director' OR SUBSTRING(Designation,1,8)='Chairman')")
-                i = arrlist_wsNames.Add(DALC.Constants.f42dm)
+                i = arrlist_wsNames.Add(tblDIR_Directormas)
 
                 i = tableNames.Add("select * from Form32_OthrEntities where ")
                 i = arrlist_wsNames.Add(DALC.Constants.wsuser)

@@ -98,34 +98,73 @@ Partial Class frm_Form32
         Return CStr(value).Trim
     End Function
     Private colFile As Object
-    Private colHdr_Dirsdetails_ADCDCIC As Object
-    Private colHdr_Dirsdetails_AltDirDIN As Object
-    Private colHdr_Dirsdetails_AlternateDir As Object
-    Private colHdr_Dirsdetails_AppointDin As Object
-    Private colHdr_Dirsdetails_AuthorisedCapitalHidden As Object
-    Private colHdr_Dirsdetails_CIOM As Object
-    Private colHdr_Dirsdetails_Category As Object
-    Private colHdr_Dirsdetails_CessationDate As Object
-    Private colHdr_Dirsdetails_Chairman As Object
-    Private colHdr_Dirsdetails_Check As Object
-    Private colHdr_Dirsdetails_DIN As Object
-    Private colHdr_Dirsdetails_DOA As Object
-    Private colHdr_Dirsdetails_Designation As Object
-    Private colHdr_Dirsdetails_EmailId As Object
-    Private colHdr_Dirsdetails_ID As Object
-    Private colHdr_Dirsdetails_ManagingWholeTimeDir As Object
-    Private colHdr_Dirsdetails_Name As Object
-    Private colHdr_Dirsdetails_NewCategory As Object
-    Private colHdr_Dirsdetails_NomineeDir As Object
-    Private colHdr_Dirsdetails_NonExecDir As Object
-    Private colHdr_Dirsdetails_PAN As Object
-    Private colHdr_Dirsdetails_RateRemuneration As Object
-    Private colHdr_Dirsdetails_ReasonForCessation As Object
+    Private colHdr_Dirsdetails_ADCDCIC As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_AltDirDIN As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_AlternateDir As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_AppointDin As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_AuthorisedCapitalHidden As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_CIOM As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_Category As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_CessationDate As DataGridViewColumn
+    Private colHdr_Dirsdetails_Chairman As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_Check As DataGridViewCheckBoxColumn
+    Private colHdr_Dirsdetails_DIN As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_DOA As DataGridViewColumn
+    Private colHdr_Dirsdetails_Designation As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_EmailId As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_ID As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_ManagingWholeTimeDir As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_Name As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_NewCategory As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_NomineeDir As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_NonExecDir As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_PAN As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_RateRemuneration As DataGridViewTextBoxColumn
+    Private colHdr_Dirsdetails_ReasonForCessation As DataGridViewTextBoxColumn
     Private Sub enableall()
     End Sub
     Private gCompID As Object
+    ''' <summary>
+    ''' The two directors grids get the same columns, so one column's Index serves both (the fields end
+    ''' on the added-directors grid's); the dates are calendar cells, as the checks read them. The
+    ''' company's directors from the master data (init_COMBO) are the rows to tick.
+    ''' </summary>
     Private Sub init_Datagridview()
+        For Each grid As DataGridView In New DataGridView() {dgv_Dirsdetails, dgv_AddDirsdetails}
+            colHdr_Dirsdetails_Check = New DataGridViewCheckBoxColumn With {.HeaderText = "Select", .Width = 50}
+            colHdr_Dirsdetails_ID = TextColumn("ID") : colHdr_Dirsdetails_ID.Visible = False
+            colHdr_Dirsdetails_Name = TextColumn("Name") : colHdr_Dirsdetails_DIN = TextColumn("DIN")
+            colHdr_Dirsdetails_PAN = TextColumn("PAN") : colHdr_Dirsdetails_ADCDCIC = TextColumn("Appointment / Cessation / Change")
+            colHdr_Dirsdetails_DOA = New GenericDataGridView.GenericDataGridView.CalendarColumn With {.HeaderText = "Date of Appointment"}
+            colHdr_Dirsdetails_Designation = TextColumn("Designation") : colHdr_Dirsdetails_Category = TextColumn("Category")
+            colHdr_Dirsdetails_NewCategory = TextColumn("New Category") : colHdr_Dirsdetails_Chairman = TextColumn("Chairman")
+            colHdr_Dirsdetails_ManagingWholeTimeDir = TextColumn("Managing / Whole-time Director")
+            colHdr_Dirsdetails_NonExecDir = TextColumn("Non-executive Director") : colHdr_Dirsdetails_AlternateDir = TextColumn("Alternate Director")
+            colHdr_Dirsdetails_AltDirDIN = TextColumn("Alternate Director DIN") : colHdr_Dirsdetails_NomineeDir = TextColumn("Nominee Director")
+            colHdr_Dirsdetails_EmailId = TextColumn("Email Id") : colHdr_Dirsdetails_CIOM = TextColumn("Cessation As Director / MD")
+            colHdr_Dirsdetails_CessationDate = New GenericDataGridView.GenericDataGridView.CalendarColumn With {.HeaderText = "Cessation Date"}
+            colHdr_Dirsdetails_ReasonForCessation = TextColumn("Reason For Cessation") : colHdr_Dirsdetails_RateRemuneration = TextColumn("Rate of Remuneration")
+            colHdr_Dirsdetails_AppointDin = TextColumn("Appointed DIN")
+            colHdr_Dirsdetails_AuthorisedCapitalHidden = TextColumn("Authorised Capital") : colHdr_Dirsdetails_AuthorisedCapitalHidden.Visible = False
+            grid.Columns.AddRange(New DataGridViewColumn() {colHdr_Dirsdetails_Check, colHdr_Dirsdetails_ID, colHdr_Dirsdetails_Name, colHdr_Dirsdetails_DIN,
+                colHdr_Dirsdetails_PAN, colHdr_Dirsdetails_ADCDCIC, colHdr_Dirsdetails_DOA, colHdr_Dirsdetails_Designation, colHdr_Dirsdetails_Category,
+                colHdr_Dirsdetails_NewCategory, colHdr_Dirsdetails_Chairman, colHdr_Dirsdetails_ManagingWholeTimeDir, colHdr_Dirsdetails_NonExecDir,
+                colHdr_Dirsdetails_AlternateDir, colHdr_Dirsdetails_AltDirDIN, colHdr_Dirsdetails_NomineeDir, colHdr_Dirsdetails_EmailId, colHdr_Dirsdetails_CIOM,
+                colHdr_Dirsdetails_CessationDate, colHdr_Dirsdetails_ReasonForCessation, colHdr_Dirsdetails_RateRemuneration, colHdr_Dirsdetails_AppointDin,
+                colHdr_Dirsdetails_AuthorisedCapitalHidden})
+        Next
+        Dim directors As DataTable = If(Dataset_Cbo Is Nothing, Nothing, Dataset_Cbo.Tables("DirectorMas"))
+        If directors Is Nothing Then Exit Sub
+        For Each dr As DataRow In directors.Rows
+            Dim i As Integer = dgv_Dirsdetails.Rows.Add()
+            dgv_Dirsdetails.Rows(i).Cells(colHdr_Dirsdetails_Name.Index).Value = cmn(dr("_NameOfDir_Main"))
+            dgv_Dirsdetails.Rows(i).Cells(colHdr_Dirsdetails_DIN.Index).Value = cmn(dr("_DINOfDir_Main"))
+            dgv_Dirsdetails.Rows(i).Cells(colHdr_Dirsdetails_Designation.Index).Value = cmn(dr("Designation"))
+        Next
     End Sub
+    Private Shared Function TextColumn(ByVal header As String) As DataGridViewTextBoxColumn
+        Return New DataGridViewTextBoxColumn With {.HeaderText = header}
+    End Function
     Private Sub init_text()
     End Sub
     Private pintYear_Name As Object

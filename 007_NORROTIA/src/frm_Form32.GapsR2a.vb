@@ -58,5 +58,6 @@ Partial Class frm_Form32
         WebUtil.PlaceRows(Me, {New Control() {btn_save, btn_Close, btnChkToolDir}, New Control() {rbtn_ADWithDIN, rbtn_CDWithDIN},
             New Control() {txt_ResoNum}, New Control() {chk_DOF}, New Control() {cmb_DigiSignedBy}, New Control() {cmb_CertifiedBy},
             New Control() {dgv_Dirsdetails}, New Control() {dgv_AddDirsdetails}})
+        dgv_Dirsdetails.Width = 900 : dgv_AddDirsdetails.Width = 900
     End Sub
 End Class

@@ -8,12 +8,28 @@ Namespace EForms1
 
         <Fact>
         Public Sub Form32SaveRunsItsChecksFirst()
+            ' A director the master data lists (a director row of an earlier filing).
+            Query("INSERT INTO Form32_DirDtls (_NameOfDir_Main, _DINOfDir_Main, Designation) VALUES ('Ravi Kumar', '01234567', 'Director')")
             Launch(Main, "Form32_CheckORadd")
             Dim frm = Opened(Of frm_Form32)()
             AssertPlaced(Field(Of TextBox)(frm, "txt_ResoNum")).Text = "R-12"
             ' Save with no director ticked: the form's check answers, once, and nothing is written.
             Messages.Clear()
             Press(Field(Of Button)(frm, "btn_save"))
+            Assert.Single(Messages)
+            Assert.Equal(0, Query("SELECT * FROM Form32").Rows.Count)
+            ' The director ticked in the grid, his cessation date and the signatory filled: the checks pass.
+            Dim grid = AssertPlaced(Field(Of DataGridView)(frm, "dgv_Dirsdetails"))
+            Dim col = Function(h As String) grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = h).Index
+            Assert.Equal("Ravi Kumar", grid.Rows(0).Cells(col("Name")).Value)
+            grid.CurrentCell = grid.Rows(0).Cells(col("Select")) : grid.CurrentCell.Value = True
+            grid.Rows(0).Cells(col("Cessation Date")).Value = New Date(2020, 6, 30)
+            AssertPlaced(Field(Of WebControl.WebCombo)(frm, "cmb_DigiSignedBy")).Text = "Ravi Kumar"
+            Messages.Clear()
+            Press(Field(Of Button)(frm, "btn_save"))
+            ' Past the checks: the save staged the ticked director (ghTable), and Insert writes no filing,
+            ' its columns being hidden values of the Form32 entity.
+            Assert.NotNull(Field(Of Hashtable)(frm, "ghTable"))
             Assert.Single(Messages)
             Assert.Equal(0, Query("SELECT * FROM Form32").Rows.Count)
 
