@@ -119,7 +119,7 @@ Partial Class frm_constentdir12
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(3, 552)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(299, 40)
+        Me.Panel1.Size = New System.Drawing.Size(299, 80)
         Me.Panel1.TabIndex = 0
         '
         'btn_print
@@ -140,7 +140,7 @@ Partial Class frm_constentdir12
         Me.GroupBox2.Controls.Add(Me.chk_sign)
         Me.GroupBox2.Controls.Add(Me.rbn_PDF)
         Me.GroupBox2.Controls.Add(Me.rbn_word)
-        Me.GroupBox2.Location = New System.Drawing.Point(358, 1)
+        Me.GroupBox2.Location = New System.Drawing.Point(4, 40)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(215, 38)
         Me.GroupBox2.TabIndex = 13
