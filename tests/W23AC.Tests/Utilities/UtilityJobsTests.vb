@@ -273,7 +273,7 @@ Namespace Utilities
             Dim rows = WaitForItems(Field(Of ListView)(list, "list_pfx"))
             list.Close()
             Assert.Equal("Acme Private Limited", rows(0).SubItems(1).Text)
-            Assert.Equal(Date.Today.AddDays(3650).ToShortDateString(), rows(0).SubItems(3).Text)
+            Assert.Equal(New System.Security.Cryptography.X509Certificates.X509Certificate2(file, "secret").NotAfter.ToShortDateString(), rows(0).SubItems(3).Text)
         End Sub
 
         <Fact>
