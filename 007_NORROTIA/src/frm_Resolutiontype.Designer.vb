@@ -91,7 +91,7 @@ Partial Class frm_Resolutiontype
         Me.Label1.AutoSize = True
         Me.Label1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.Color.Green
-        Me.Label1.Location = New System.Drawing.Point(5, 260)
+        Me.Label1.Location = New System.Drawing.Point(5, 0)
         Me.Label1.Margin = New System.Windows.Forms.Padding(1, 0, 1, 0)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(144, 15)
@@ -127,7 +127,7 @@ Partial Class frm_Resolutiontype
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.txt_NodeName)
         Me.GroupBox1.Controls.Add(Me.btn_Save)
-        Me.GroupBox1.Location = New System.Drawing.Point(5, 78)
+        Me.GroupBox1.Location = New System.Drawing.Point(5, 228)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(326, 82)
         Me.GroupBox1.TabIndex = 24
