@@ -366,13 +366,13 @@ Partial Class frm_ResolMaster
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = "ID"
-        Me.ColumnHeader5.Width = 0
+        Me.ColumnHeader5.Text = "Name"
+        Me.ColumnHeader5.Width = 304
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = "Name"
-        Me.ColumnHeader6.Width = 304
+        Me.ColumnHeader6.Text = "ID"
+        Me.ColumnHeader6.Width = 0
         '
         'TypeId
         '

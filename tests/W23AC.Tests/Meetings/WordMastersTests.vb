@@ -134,6 +134,8 @@ Namespace Meetings
             host.SendOption(0)
             Dim t = Shown(New frm_Resolutiontype)
             t.SendOption()
+            ' The new type's entry and Save lie clear of the list of types.
+            Assert.False(Field(Of ListView)(t, "lvw_templist").Bounds.IntersectsWith(Field(Of TextBox)(t, "txt_NodeName").Parent.Bounds))
             Field(Of TextBox)(t, "txt_NodeName").Text = "Board"
             Field(Of Button)(t, "btn_Save").PerformClick()
             Dim f = Shown(New frm_ResolMaster)
