@@ -75,7 +75,8 @@ Partial Class frm_Form1A
     ' The designer gives the form's controls no place, and most fields the save reads (FillForm1AData)
     ' are made here without one: each row of fields is set beside its label, in the save's order,
     ' under the Save (a box shown as a button, so each press saves), Submit, Generate XML and Close
-    ' buttons; the promoter and director lists the save reads, and the check before Submit's save, last.
+    ' buttons; the promoter and director lists the save reads, and the check before Submit's save, last;
+    ' all on the page of the form's tab control.
     Private Sub PlaceFields(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim rows As Control()() = {New Control() {chk_Save_Form1A, btn_Submit_XBRL, btnGenerateXML, btn_Close}, New Control() {lblField01, dtpField01},
             New Control() {lblField02, rdoField02Yes, rdoField02No}, New Control() {lblField03, inpField03},
@@ -98,6 +99,11 @@ Partial Class frm_Form1A
             New Control() {dgPrommember}, New Control() {dgDirMaster, btnDirectors}, New Control() {rb_State_Proposed, lstv_Statn_Promotr_registred}}
         chk_Save_Form1A.Appearance = Appearance.Button
         WebUtil.PlaceRows(Me, rows)
+        Dim page As New TabPage With {.Text = "Form 1A"}
+        page.Controls.Add(Controls(0))
+        Form1ATabControl.TabPages.Add(page)
+        Form1ATabControl.Dock = DockStyle.Fill
+        Form1ATabControl.BringToFront()
     End Sub
     Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
@@ -297,7 +303,12 @@ Partial Class frm_Form1A
     Friend Sub Remplire_Type_NonBloquant()
     End Sub
     Friend respuesta As Object
-    Friend WithEvents tabctrl_Appointment As New TabControl
+    ' The tab control the check before Submit's save turns to: the form's own, whose page holds the rows.
+    Friend ReadOnly Property tabctrl_Appointment As TabControl
+        Get
+            Return Form1ATabControl
+        End Get
+    End Property
     Friend Const tnBranch As String = ""
     Friend Const tnComp As String = ""
     Friend Const tnMainTable As String = ""

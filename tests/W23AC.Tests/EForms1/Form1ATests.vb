@@ -38,6 +38,12 @@ Namespace EForms1
             Press(save)
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Assert.Equal(rows.Count, Query("SELECT * FROM Form1A").Rows.Count)
+            ' Submit with "state proposed" ticked and no promoter: the check turns to the list's page and says so.
+            Press(Field(Of RadioButton)(frm, "rb_State_Proposed"))
+            Messages.Clear()
+            Press(Field(Of Button)(frm, "btn_Submit_XBRL"))
+            Assert.Single(Messages)
+            Assert.True(Field(Of TabControl)(frm, "tabctrl_Appointment").SelectedTab.Contains(Field(Of Control)(frm, "lstv_Statn_Promotr_registred")))
         End Sub
     End Class
 End Namespace
