@@ -916,6 +916,9 @@ Public Class XmlStructureMas_DALC
                 ' The Form 23 (MGT-14) XML layout, under the name the BLL copies for the XML writer.
                 arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_MGT14 ")
                 arrcol.Add("TempData_Form23")
+                ' The layout Generate writes when the resolutions are merged, under the name the BLL copies.
+                arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_MGT14_ProReso ")
+                arrcol.Add("TempData_Form23_ProReso")
                 ' MGT14 gathers five result sets in one call: the structure, its document summary,
                 ' countries, industrial activity codes and resolution-purpose codes.
                 arrtbl.Add("select SchemeName,MasterNamespace,ElementName,Attibutes,Children,Mandatory,DataType,WidthPattern,SrNo from MasterDetail_MGT14 ")

@@ -1184,9 +1184,10 @@ Partial Public Class XmlStructureMas_BLL
 
 
     ''' <summary>
-    ''' Takes up to five tables from the MGT14 set for Fyear: directors, fixed assets,
-    ''' CodeDescMaster_Table, TempData_indusact_form23 and TempData_Form23. The last two carry
-    ''' the same names as the tables returned by the IndusAct and PurposeOfReso methods.
+    ''' Takes up to six tables from the MGT14 set for Fyear: directors, fixed assets,
+    ''' CodeDescMaster_Table, TempData_indusact_form23, TempData_Form23 and TempData_Form23_ProReso
+    ''' (the merged resolutions' layout). The two before it carry the same names as the tables
+    ''' returned by the IndusAct and PurposeOfReso methods.
     ''' </summary>
     Public Function GetData_XmlStructure_FormMGT14(ByVal Fyear As Integer) As DataSet
         Dim ds As New DataSet
@@ -1239,6 +1240,14 @@ Partial Public Class XmlStructureMas_BLL
                     If dset_XmlStructure_FormMGT14.Tables("TempData_Form23") IsNot Nothing Then
 
                         Dim newBtableFormGNL3 As DataTable = dset_XmlStructure_FormMGT14.Tables("TempData_Form23").Copy
+                        newBtableFormGNL3.AcceptChanges()
+                        ds.Tables.Add(newBtableFormGNL3)
+                        ds.AcceptChanges()
+                    End If
+
+                    If dset_XmlStructure_FormMGT14.Tables("TempData_Form23_ProReso") IsNot Nothing Then
+
+                        Dim newBtableFormGNL3 As DataTable = dset_XmlStructure_FormMGT14.Tables("TempData_Form23_ProReso").Copy
                         newBtableFormGNL3.AcceptChanges()
                         ds.Tables.Add(newBtableFormGNL3)
                         ds.AcceptChanges()

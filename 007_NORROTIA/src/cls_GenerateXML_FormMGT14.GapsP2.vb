@@ -2,7 +2,8 @@
 ' Given: the company the data layer reads (mdl_ResultType); the layout's table and columns (tbl_config:
 ' MasterDetail_MGT14, as the BLL hands it on under TempData_Form23; Children 0 opens ElementName, 1 closes
 ' it, 2 writes it with DataType 0 the text SchemeName, 1 the value saved in the column SchemeName of the
-' table MasterNamespace, shown by WidthPattern as 1 text or 3 a date); the saved filing's table (tblForm23,
+' table MasterNamespace, shown by WidthPattern as 1 text or 3 a date; the merged resolutions' layout,
+' MasterDetail_MGT14_ProReso, under TempData_Form23_ProReso); the saved filing's table (tblForm23,
 ' the row whose ID_tbl2 is the filing) with the columns its typed texts and dates are saved in, each cell
 ' named as its column. The other table, field, tab, position and tag names are values the code hides
 ' behind names: plain stand-ins holding an empty value.
@@ -72,7 +73,7 @@ Partial Public Class cls_GenerateXML_FormMGT14
         Friend Const [MgtACC1_DisclosureDirector] As String = ""
     End Class
     Private NotInheritable Class tbl_config
-        Friend Const [E_STRUC_PROPOSED_RESOLN] As String = ""
+        Friend Const [E_STRUC_PROPOSED_RESOLN] As String = "TempData_Form23_ProReso"
         Friend Const [E_STRUCTURE_MAS] As String = "TempData_Form23"
         Friend Const [E_STRUCTURE_MAS_10ATTRIBUTE] As String = "Attibutes"
         Friend Const [E_STRUCTURE_MAS_2NAME] As String = "ElementName"

@@ -98,6 +98,17 @@ Namespace EForms1
             For Each value In {"<DataInput3>Pune</DataInput3>", "<DataInput4>2020-06-15</DataInput4>", "<DataInput6>Board resolution</DataInput6>"}
                 Assert.Contains(value, data)
             Next
+            ' With the resolutions merged, Generate writes their own layout, with the resolution typed.
+            Press(Field(Of CheckBox)(frm, "chk_mergeresolutions"))
+            IO.Directory.CreateDirectory(IO.Path.Combine(exe, "InputTempData"))
+            SaveAs = IO.Path.Combine(m_Folder, "Form23Merged.pdf")
+            Field(Of Button)(frm, "btn_GenerateForm23").PerformClick()
+            Pump(2000)
+            IO.Directory.Delete(IO.Path.Combine(exe, "InputTempData"), True)
+            reader = New iTextSharp.text.pdf.PdfReader(IO.Path.Combine(m_Folder, "Form23Merged.pdf"))
+            data = reader.AcroFields.Xfa.DatasetsNode.InnerXml
+            reader.Close()
+            Assert.Contains("<FormMGT14><DataInput3>Pune</DataInput3><DataInput4>2020-06-15</DataInput4><DataInput6>Board resolution</DataInput6>", data)
             frm.Close()
 
             ' The dashboard's Form 23 launcher (U3) offers the same filing for the year.
