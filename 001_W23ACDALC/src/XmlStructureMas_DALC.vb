@@ -579,6 +579,9 @@ Public Class XmlStructureMas_DALC
 
                 cmd = New Data.OleDb.OleDbCommand
 
+                ' Form 1A's XML layout, under the name the BLL copies for the XML writer.
+                arrtbl.Add("select * from MasterDetail_INC_1 ")
+                arrcol.Add("TempData_formINC1")
                 ' The table is MasterDetail_INC_1 with an underscore, but the result name
                 ' XMLStructureMas_INC1 drops it. Callers must use the name from arrcol, not the
                 ' table name.

@@ -1,5 +1,8 @@
 ' Members that Cls_GenrateXML_FormINC1 uses and no piece declares, written from their callers.
-' The table, field, tag and element names below are values the code hides behind names: plain
+' Given: the filing's detail rows (Form1A, each answer under its label's name in ElementName), the
+' answer to field 02 that picks the body (1 a new company), and the layout (MasterDetail_INC_1, as the
+' BLL hands it on under TempData_formINC1, its columns as MGT-14's layout names them, with BodyType).
+' The other table, field, tag and element names below are values the code hides behind names: plain
 ' stand-ins holding an empty value. DataType.Number and DataType.Text are the defaults handed to
 ' CheckNull (0 and "").
 Partial Public Class Cls_GenrateXML_FormINC1
@@ -49,7 +52,7 @@ Partial Public Class Cls_GenrateXML_FormINC1
             Friend Const [Existing_Company_Name] As String = ""
             Friend Const [Filter_Applicant] As String = ""
             Friend Const [Filter_Company] As String = ""
-            Friend Const [Filter_Form_Type] As String = ""
+            Friend Const [Filter_Form_Type] As String = "ElementName='lblField02'"
             Friend Const [Filter_Proposed_Name1] As String = ""
             Friend Const [Filter_Proposed_Name2] As String = ""
             Friend Const [Filter_Proposed_Name3] As String = ""
@@ -104,35 +107,35 @@ Partial Public Class Cls_GenrateXML_FormINC1
         End Class
         Friend NotInheritable Class Table
             Friend Const [AttacId] As String = ""
-            Friend Const [FileId] As String = ""
+            Friend Const [FileId] As String = "ElementName"
             Friend Const [RecordId] As String = ""
             Friend Const [tblChargeInst] As String = ""
             Friend Const [tblCompany] As String = ""
             Friend Const [tblDirector] As String = ""
-            Friend Const [tblFile] As String = ""
+            Friend Const [tblFile] As String = "Form1A"
             Friend Const [tblObserver] As String = ""
             Friend Const [tblPastDirectors] As String = ""
             Friend Const [tblPresentDirectors] As String = ""
         End Class
         Friend NotInheritable Class XmlStructureMas
-            Friend Const [AttrFlag] As String = ""
-            Friend Const [AttrName] As String = ""
-            Friend Const [AttrType] As String = ""
-            Friend Const [BodyExistingCompany] As String = ""
-            Friend Const [BodyNewCompany] As String = ""
-            Friend Const [BodyType] As String = ""
+            Friend Const [AttrFlag] As String = "Mandatory"
+            Friend Const [AttrName] As String = "Attibutes"
+            Friend Const [AttrType] As String = "WidthPattern"
+            Friend Const [BodyExistingCompany] As String = "ExistingCompany"
+            Friend Const [BodyNewCompany] As String = "NewCompany"
+            Friend Const [BodyType] As String = "BodyType"
             Friend Const [CountryCode] As String = ""
             Friend Const [CountryId] As String = ""
-            Friend Const [FieldName] As String = ""
-            Friend Const [SortOrder] As String = ""
-            Friend Const [TableName] As String = ""
+            Friend Const [FieldName] As String = "SchemeName"
+            Friend Const [SortOrder] As String = "SrNo"
+            Friend Const [TableName] As String = "MasterNamespace"
             Friend Const [tblCompanyType] As String = ""
             Friend Const [tblCountry] As String = ""
             Friend Const [TypeName] As String = ""
-            Friend Const [ValueType] As String = ""
-            Friend Const [xmlCodeId] As String = ""
-            Friend Const [xmlName] As String = ""
-            Friend Const [xmlStructureMas] As String = ""
+            Friend Const [ValueType] As String = "DataType"
+            Friend Const [xmlCodeId] As String = "Children"
+            Friend Const [xmlName] As String = "ElementName"
+            Friend Const [xmlStructureMas] As String = "TempData_formINC1"
         End Class
     End Class
     Private NotInheritable Class DefaultElement

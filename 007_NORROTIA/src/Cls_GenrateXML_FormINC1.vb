@@ -139,15 +139,15 @@ Public Class Cls_GenrateXML_FormINC1
     End Sub
 
     ''' <summary>
-    ''' Loads the data and the structure, then returns ValidateError, which nothing sets, so the
-    ''' result is always False. The load is the part that matters: GenerateXml reads m_dsData and
+    ''' Loads the data and the structure, then returns True when there is no ValidateError, which
+    ''' nothing sets. The load is the part that matters: GenerateXml reads m_dsData and
     ''' m_dsXml, so Validate must be called first on the same instance.
     ''' </summary>
     Public Function Validate() As Boolean
         Dim ValidateError As Boolean = False
 
         GetFormData() 'Get data from DB
-        Return ValidateError
+        Return Not ValidateError
 
     End Function
 

@@ -520,7 +520,7 @@ Partial Public Class frm_Form1A
 
     ''' <summary>
     ''' Reads the template, writes a stamped copy to outputFile, loads the XFA data from the file at
-    ''' strXBRLFileDate and flattens the fields. The version character '1' and append set to False
+    ''' strXBRLFileDate and keeps the form unflattened, with its data. The version character '1' and append set to False
     ''' make the stamper write a complete new file rather than an incremental update.
     ''' </summary>
     Private Sub Create_XBRL_PDF(ByVal newFile As String, ByVal outputFile As String, ByVal strXBRLFileDate As String)
@@ -537,8 +537,8 @@ Partial Public Class frm_Form1A
 
         XFA.FillXfaForm(strXBRLFileDate)
 
-        ' Flattening the form so the prefilled information will not be able to change
-        stamper.FormFlattening = True
+        ' Flattening stays off, as it would drop the XFA form and the prefilled information with it
+        stamper.FormFlattening = False
         ' Closing the stamper writes the flattened PDF and closes the output FileStream; the
         ' reader is closed only after that.
         stamper.Close()

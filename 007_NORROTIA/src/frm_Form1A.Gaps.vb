@@ -99,6 +99,10 @@ Partial Class frm_Form1A
             New Control() {dgPrommember}, New Control() {dgDirMaster, btnDirectors}, New Control() {rb_State_Proposed, lstv_Statn_Promotr_registred}}
         chk_Save_Form1A.Appearance = Appearance.Button
         WebUtil.PlaceRows(Me, rows)
+        ' Each answer is saved (and its XML finds it) under its label's name, the label's Tag.
+        For Each row As Control() In rows
+            If TypeOf row(0) Is Label AndAlso row(0).Tag Is Nothing Then row(0).Tag = row(0).Name
+        Next
         Dim page As New TabPage With {.Text = "Form 1A"}
         page.Controls.Add(Controls(0))
         Form1ATabControl.TabPages.Add(page)
@@ -184,10 +188,12 @@ Partial Class frm_Form1A
         Promoter()
         Directors()
     End Sub
-    ' The record just saved becomes the one the form works on, so the next save updates it.
+    ' The record just saved becomes the one the form works on, so the next save updates it and
+    ' Generate XML writes it.
     Friend Sub fn_Update_Saved_ID(ByVal arg1 As Object)
         gvar_TransactionID = CInt(arg1)
         MasterID = CInt(arg1)
+        intActionR = CInt(arg1)
     End Sub
     ' The form's check before a save.
     Friend Function fn_Validate() As Boolean

@@ -5602,3 +5602,58 @@ INSERT INTO [MasterDetail_MGT14_ProReso] ([ElementName], [Children], [DataType],
   ('DataInput10', '2', '1', 'tblForm23', 'DataInput10', '1', 6),
   ('FormMGT14', '1', NULL, NULL, NULL, NULL, 7),
   ('iXBRL', '1', NULL, NULL, NULL, NULL, 8);
+-- Form 1A's XML (Cls_GenrateXML_FormINC1): the filing's detail rows (Form1A) give each answer, saved under its
+-- label's name (ElementName), as param_val_value; none holds an applicant's director id (a_form_seq_id).
+ALTER TABLE [Form1A] ADD COLUMN [param_val_value] TEXT GENERATED ALWAYS AS ([DataInput]) VIRTUAL;
+ALTER TABLE [Form1A] ADD COLUMN [a_form_seq_id] BIT GENERATED ALWAYS AS (0) VIRTUAL;
+-- Its layout, walked in SrNo order for the body the answer to field 02 picks (1 NewCompany, else ExistingCompany, the
+-- same elements): Children 0 opens ElementName, 1 closes it, 2 writes it with DataType 2 the answer saved under
+-- SchemeName in MasterNamespace, shown by WidthPattern as 0 a date, 4 as saved.
+ALTER TABLE [MasterDetail_INC_1] ADD COLUMN [BodyType] TEXT COLLATE NOCASE;
+INSERT INTO [MasterDetail_INC_1] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo], [BodyType]) VALUES
+  ('FormINC1', '0', NULL, NULL, NULL, NULL, 1, 'NewCompany'),
+  ('Field01', '2', '2', 'Form1A', 'lblField01', '0', 2, 'NewCompany'),
+  ('Field02', '2', '2', 'Form1A', 'lblField02', '4', 3, 'NewCompany'),
+  ('Field03', '2', '2', 'Form1A', 'lblField03', '4', 4, 'NewCompany'),
+  ('ChargeInMCA', '2', '2', 'Form1A', 'lblChargeInMCA', '4', 5, 'NewCompany'),
+  ('GSMExemption', '2', '2', 'Form1A', 'lblGSMExemption', '4', 6, 'NewCompany'),
+  ('Field06', '2', '2', 'Form1A', 'lblField06', '4', 7, 'NewCompany'),
+  ('Field07', '2', '2', 'Form1A', 'lblField07', '4', 8, 'NewCompany'),
+  ('Field08', '2', '2', 'Form1A', 'lblField08', '4', 9, 'NewCompany'),
+  ('Field09', '2', '2', 'Form1A', 'lblField09', '4', 10, 'NewCompany'),
+  ('Field10', '2', '2', 'Form1A', 'lblField10', '4', 11, 'NewCompany'),
+  ('Field11', '2', '2', 'Form1A', 'lblField11', '4', 12, 'NewCompany'),
+  ('Field12', '2', '2', 'Form1A', 'lblField12', '4', 13, 'NewCompany'),
+  ('Field13', '2', '2', 'Form1A', 'lblField13', '4', 14, 'NewCompany'),
+  ('Field14', '2', '2', 'Form1A', 'lblField14', '4', 15, 'NewCompany'),
+  ('Field15', '2', '2', 'Form1A', 'lblField15', '4', 16, 'NewCompany'),
+  ('Field16', '2', '2', 'Form1A', 'lblField16', '4', 17, 'NewCompany'),
+  ('Field17', '2', '2', 'Form1A', 'lblField17', '4', 18, 'NewCompany'),
+  ('Field18', '2', '2', 'Form1A', 'lblField18', '4', 19, 'NewCompany'),
+  ('Field19', '2', '2', 'Form1A', 'lblField19', '4', 20, 'NewCompany'),
+  ('Field20', '2', '2', 'Form1A', 'lblField20', '4', 21, 'NewCompany'),
+  ('Field21', '2', '2', 'Form1A', 'lblField21', '4', 22, 'NewCompany'),
+  ('Field22', '2', '2', 'Form1A', 'lblField22', '4', 23, 'NewCompany'),
+  ('Field23', '2', '2', 'Form1A', 'lblField23', '4', 24, 'NewCompany'),
+  ('Field24', '2', '2', 'Form1A', 'lblField24', '4', 25, 'NewCompany'),
+  ('Field25', '2', '2', 'Form1A', 'lblField25', '4', 26, 'NewCompany'),
+  ('Field26', '2', '2', 'Form1A', 'lblField26', '4', 27, 'NewCompany'),
+  ('Field27', '2', '2', 'Form1A', 'lblField27', '4', 28, 'NewCompany'),
+  ('Field28', '2', '2', 'Form1A', 'lblField28', '4', 29, 'NewCompany'),
+  ('Field29', '2', '2', 'Form1A', 'lblField29', '4', 30, 'NewCompany'),
+  ('Field30', '2', '2', 'Form1A', 'lblField30', '4', 31, 'NewCompany'),
+  ('Field31', '2', '2', 'Form1A', 'lblField31', '4', 32, 'NewCompany'),
+  ('Field32', '2', '2', 'Form1A', 'lblField32', '4', 33, 'NewCompany'),
+  ('Field33', '2', '2', 'Form1A', 'lblField33', '4', 34, 'NewCompany'),
+  ('Field34', '2', '2', 'Form1A', 'lblField34', '4', 35, 'NewCompany'),
+  ('Field35', '2', '2', 'Form1A', 'lblField35', '4', 36, 'NewCompany'),
+  ('Field36', '2', '2', 'Form1A', 'lblField36', '4', 37, 'NewCompany'),
+  ('Field37', '2', '2', 'Form1A', 'lblField37', '4', 38, 'NewCompany'),
+  ('Field38', '2', '2', 'Form1A', 'lblField38', '4', 39, 'NewCompany'),
+  ('Field39', '2', '2', 'Form1A', 'lblField39', '4', 40, 'NewCompany'),
+  ('Field40', '2', '2', 'Form1A', 'lblField40', '4', 41, 'NewCompany'),
+  ('Field41', '2', '2', 'Form1A', 'lblField41', '4', 42, 'NewCompany'),
+  ('Field42', '2', '2', 'Form1A', 'lblField42', '4', 43, 'NewCompany'),
+  ('FormINC1', '1', NULL, NULL, NULL, NULL, 44, 'NewCompany');
+INSERT INTO [MasterDetail_INC_1] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo], [BodyType])
+  SELECT [ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo], 'ExistingCompany' FROM [MasterDetail_INC_1] WHERE [BodyType] = 'NewCompany';

@@ -38,6 +38,24 @@ Namespace EForms1
             Press(save)
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Assert.Equal(rows.Count, Query("SELECT * FROM Form1A").Rows.Count)
+            ' Generate XML writes the filing's XML beside the exe and fills the INC-1 template with it, saved where the user says.
+            Dim exe As String = Application.StartupPath, pdf As String = IO.Path.Combine(m_Folder, "Form1A.pdf")
+            If IO.Directory.Exists(IO.Path.Combine(exe, "XBRLOutput")) Then IO.Directory.Delete(IO.Path.Combine(exe, "XBRLOutput"), True)
+            IO.Directory.CreateDirectory(IO.Path.Combine(exe, "XBRLOutput"))
+            IO.Directory.CreateDirectory(IO.Path.Combine(exe, "AttachmentPDFForm"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AttachmentPDFForm", "Ahframe1.pdf"), IO.Path.Combine(exe, "AttachmentPDFForm", "Ahframe1.pdf"), True)
+            SaveAs = pdf
+            Press(Field(Of Button)(frm, "btnGenerateXML"))
+            Pump(2000)
+            Dim xml = IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(exe, "XBRLOutput")).Single())
+            IO.Directory.Delete(IO.Path.Combine(exe, "XBRLOutput"), True)
+            Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
+            Dim data = reader.AcroFields.Xfa.DatasetsNode.InnerXml
+            reader.Close()
+            For Each value In {"<Field17>Acme Private Limited</Field17>", "<Field33>Mumbai</Field33>", "<Field06>Listed</Field06>"}
+                Assert.Contains(value, xml)
+                Assert.Contains(value, data)
+            Next
             ' Submit with "state proposed" ticked and no promoter: the check turns to the list's page and says so.
             Press(Field(Of RadioButton)(frm, "rb_State_Proposed"))
             Messages.Clear()
