@@ -890,7 +890,7 @@ CREATE TABLE [DirectorMast] (
   [DateResignation] DOUBLE DEFAULT 0,
   [DateChangeDesignation] DOUBLE DEFAULT 0,
   [AddressID] INT DEFAULT 0,
-  [DirectorID] INT DEFAULT 0,
+  [DirectorID] TEXT COLLATE NOCASE GENERATED ALWAYS AS ([DIN]),
   [ResignationDate] DATETIME,
   [Name] TEXT COLLATE NOCASE
 );

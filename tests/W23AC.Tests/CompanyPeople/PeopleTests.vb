@@ -113,6 +113,10 @@ Namespace CompanyPeople
                 If round = 2 Then
                     ' Reopened, the signatory saved is shown as on file and can't be ticked again.
                     Assert.Equal({True, False}, grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).ReadOnly))
+                    ' Saved again, the signatory on file (its DIN in the master) is not stored twice.
+                    grid.Rows(1).Cells(4).Value = "Company Secretary"
+                    Field(Of Button)(list, "btn_Save").PerformClick()
+                    Application.DoEvents()
                     Exit For
                 End If
                 ' The secretary's designation must be chosen before the save.
