@@ -1,8 +1,17 @@
-' Members that the pieces of frm_ImportExitCase use and no piece declares, written from their callers.
-' Values the code hides or that no caller shows (constants given "", fields left unset, lookups that
-' give "", 0 or Nothing) are plain stand-ins holding the type's empty value; nothing is decoded.
+' Members that the pieces of frm_ImportExitCase use and no piece declares, written from their callers:
+' the company and the year the import is for, as SendOption hands them in.
 Partial Class frm_ImportExitCase
-    Friend Chakra_year_Id As Object
-    Friend Const GblCCName As String = ""
-    Friend Const GblFcYear As String = ""
+    Friend ReadOnly Property Chakra_year_Id As Integer
+        Get
+            Return Cin
+        End Get
+    End Property
+    ' The company's name as the company list (comaster) holds it, shown on the screen.
+    Friend ReadOnly Property GblCCName As String
+        Get
+            Dim rows() As DataRow = New W23ACBLL.CompanyMaster().GetDataCompanyDetails().Tables("comaster").Select("id = " & Cin)
+            Return If(rows.Length > 0, CStr(rows(0)("CompanyName")), "")
+        End Get
+    End Property
+    Friend GblFcYear As Integer
 End Class

@@ -54,7 +54,7 @@ Public Class frm_ImportExitCase
     Public Sub SendOption(ByVal formtype As String, ByVal compId As Integer, ByVal _fyear As Integer, ByVal xmldoc1 As XmlDocument)
         Me.formtype = formtype
         Cin = compId
-        _fyear = _fyear
+        GblFcYear = _fyear
         ' Only the field reference is stored; the caller's document object itself is what
         ' GetXmlData searches until Save swaps in the Form16 subtree.
         doc = xmldoc1

@@ -433,9 +433,24 @@ Namespace XmlImport
             Assert.Equal("1", CStr(Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'MeetingHeld'").Rows(0)(0)))
             Assert.Contains("Successfully imported", m_Messages)
             ' The same file again finds that company: nothing is made or saved twice; the filing's year (CurrentFY 2023 is 2022-23) holds it.
+            ' Asked whether to replace its data, the user answers Yes: the re-import window shows the
+            ' company and the year with its rows; Save (the file holds no Form16 part), then Close.
+            Dim shown As String = Nothing
+            m_Drive = Function(dialog As Form)
+                          If TypeOf dialog Is frm_ImportExitCase Then
+                              shown = Field(Of Label)(dialog, "lbl_cin").Text & "|" & Field(Of Label)(dialog, "lbl_fyear").Text & "|" & Field(Of DataGridView)(dialog, "gdv_Import").Rows.Count
+                              Field(Of Button)(dialog, "btn_Save").PerformClick()
+                              Field(Of Button)(dialog, "btn_Close").PerformClick()
+                              Return True
+                          End If
+                          Dim yes = dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                          If yes IsNot Nothing Then yes.PerformClick()
+                          Return yes IsNot Nothing
+                      End Function
             m_PickFile = Fixture("AOC4.xml")
             objImport.ImportSingle_MGT7_Aoc4()
             Pump(300)
+            Assert.Equal(Rows("SELECT CompanyName FROM comaster WHERE id = " & company.Rows(0)(0)).Rows(0)(0) & "|2023-2024|4", shown)
             Assert.True(Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count = 1, String.Join("|", m_Messages))
             Assert.Equal("2022", String.Join("|", Rows("SELECT Fyear FROM tblGeneralInfo WHERE Elementname = 'YearEndDateDuringReportedPeriodAuditingStarted'").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
         End Sub
