@@ -96,13 +96,15 @@ Partial Public Class DirectorMaster
         Do
             Try
                 ' A duplicate DIN makes isdirecetorexist return False. The remote insert is then
-                ' skipped, Exit Do runs, and Insert returns False. The duplicate message is stored
-                ' in objException, not in webexception.
+                ' skipped, Exit Do runs, and Insert returns False; the duplicate message, stored in
+                ' objException, is handed back in webexception for the screen to show.
                 If isdirecetorexist(CompId) Then
                     objDirectorListDALC = New GetRemotClassObject()
 
                     Insert = objDirectorListDALC.DirectorList_Insert(DirectorMasterList, DirectorAddressList, DirectorAddList, CompId, webexception)
                     objDirectorListDALC.Dispose()
+                Else
+                    webexception = objException
                 End If
                 Exit Do
             Catch ex As Net.Sockets.SocketException
@@ -349,6 +351,8 @@ Partial Public Class DirectorMaster
                     objDirectorListDALC = New GetRemotClassObject()
                     Update = objDirectorListDALC.DirectorList_Update(DirectorMasterList, DirectorAddressList, DirectorAddList, CompId, webexception)
                     objDirectorListDALC.Dispose()
+                Else
+                    webexception = objException
                 End If
                 Exit Do
             Catch ex As Net.Sockets.SocketException

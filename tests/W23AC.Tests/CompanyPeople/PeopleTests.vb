@@ -117,6 +117,7 @@ Namespace CompanyPeople
                     grid.Rows(1).Cells(4).Value = "Company Secretary"
                     Field(Of Button)(list, "btn_Save").PerformClick()
                     Application.DoEvents()
+                    Assert.Contains(Shown, Function(m) m.EndsWith("|DIN Allready Exist."))
                     Exit For
                 End If
                 ' The secretary's designation must be chosen before the save.
