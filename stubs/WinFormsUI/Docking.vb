@@ -111,6 +111,9 @@ Namespace WeifenLuo.WinFormsUI
                 Case Else : Me.Dock = DockStyle.Fill
             End Select
             If Me.Parent IsNot panel Then panel.Controls.Add(Me)
+            ' The panel is docked after its window's other docked controls (a menu strip), so it fills
+            ' what they leave instead of lying under them.
+            panel.BringToFront()
             ' Documents fill what the side panes leave, so they go to the back of the z-order.
             If Me.Dock = DockStyle.Fill Then Me.SendToBack() Else Me.BringToFront()
             Me.Visible = True

@@ -184,6 +184,10 @@ Namespace Meetings
             For Each c As Control In {vars, Field(Of Button)(editor, "btn_Save")}
                 Assert.True(c.Visible AndAlso c.Parent.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString() & " in " & c.Parent.ClientRectangle.ToString())
             Next
+            ' The document lies where the user sees it, clear of the drafting window's menu strip.
+            Dim pane As Control = Application.OpenForms.OfType(Of frm_Panelmain)().Single(Function(p) p.Visible)
+            Dim strip As Control = Field(Of Control)(host, "CustomMenuUtilities")
+            Assert.False(pane.RectangleToScreen(pane.ClientRectangle).IntersectsWith(strip.RectangleToScreen(strip.ClientRectangle)), pane.Bounds.ToString() & " under " & strip.Bounds.ToString())
             Assert.Equal({"#Director Name#"}, Texts(vars, 0))
             vars.Items(0).Selected = True
             Run(editor, "lvw_Diclist_KeyDown", vars, New KeyEventArgs(Keys.Enter))
