@@ -540,7 +540,7 @@ Public Class frm_Splash
     ''' Shows the main window modeless: Mono keeps a modal main window above, and takes the focus back
     ''' from, every window the program opens beside it. The program still ends when the main window
     ''' closes. An error that no screen catches shows the framework's error dialog in front of the
-    ''' main window: Ignore goes on, Abort ends the program.
+    ''' main window: Ignore goes on, Abort closes the main window (which asks first), ending the program.
     ''' </summary>
     Public Sub ShowMain()
         gg_MdiMain = New MdiMain
@@ -552,8 +552,16 @@ Public Class frm_Splash
 
     Private Sub ShowError(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
         Using dlg As New ThreadExceptionDialog(e.Exception)
-            If dlg.ShowDialog(gg_MdiMain) = DialogResult.Abort Then Application.Exit()
+            If dlg.ShowDialog(gg_MdiMain) = DialogResult.Abort Then gg_MdiMain.Close()
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Mono's error dialog calls Application.Exit itself on Abort, which would close this hidden
+    ''' window, whose closing ends the program, before the main window asks: the main window decides.
+    ''' </summary>
+    Private Sub frm_Splash_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = e.CloseReason = CloseReason.ApplicationExitCall AndAlso gg_MdiMain IsNot Nothing AndAlso gg_MdiMain.Visible
     End Sub
 
     Public Sub DeleteShortCut()

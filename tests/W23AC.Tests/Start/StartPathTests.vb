@@ -43,13 +43,22 @@ Namespace Start
             DatabaseSetup.DBPath = m_OldPath
         End Sub
 
-        ' Message boxes and the start pop-up are modal: close every dialog but the forms under test.
+        ' Message boxes and the start pop-up are modal: close every dialog but the forms under test;
+        ' the error dialog's Abort is pressed when asked for, and the exit question answered so.
         Private m_UnderTest As New List(Of Form)
         Private m_ErrorShownOver As Form
+        Private m_Abort As Boolean
+        Private m_ExitAnswer As String = "Cancel"
         Private Sub CloseDialogs() Handles m_Closer.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If TypeOf f Is ThreadExceptionDialog AndAlso f.Visible Then m_ErrorShownOver = f.Owner
-                If Not m_UnderTest.Contains(f) Then f.Close()
+                Dim press = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) (m_Abort AndAlso b.DialogResult = DialogResult.Abort) OrElse (f.GetType().Name = "MessageBoxForm" AndAlso b.Text = m_ExitAnswer))
+                If press IsNot Nothing Then
+                    If press.DialogResult = DialogResult.Abort Then m_Abort = False
+                    f.BeginInvoke(New Action(AddressOf press.PerformClick))
+                ElseIf Not m_UnderTest.Contains(f) Then
+                    f.Close()
+                End If
             Next
         End Sub
 
@@ -59,6 +68,13 @@ Namespace Start
 
         <Fact>
         Public Sub LoginRefusesAWrongPasswordAndLetsTheUserInToTheMainWindow()
+            ' The splash is shown first and hidden, as the start runs it (its timer, which would run the
+            ' start, stopped); the program ends when it closes.
+            Dim splash As New frm_Splash
+            m_UnderTest.Add(splash)
+            splash.Show()
+            CType(GetType(frm_Splash).GetField("_tmr_Start", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(splash), Timer).Stop()
+            splash.Hide()
             Dim login As New frm_LogIN
             m_UnderTest.Add(login)
             login.SendOption()
@@ -75,7 +91,6 @@ Namespace Start
             Assert.False(login.Visible)
             Assert.Equal(1, CLSCompny.c_CompId)
 
-            Dim splash As New frm_Splash
             splash.ShowMain()
             Dim main As MdiMain = gg_MdiMain
             m_UnderTest.Add(main)
@@ -90,7 +105,14 @@ Namespace Start
             Application.OnThreadException(New System.ComponentModel.Win32Exception("Access denied"))
             Assert.Same(main, m_ErrorShownOver)
             Assert.True(main.Visible AndAlso main.Enabled)
-            main.Close()
+            ' Abort asks whether to exit: Cancel leaves the program running, OK ends it.
+            m_Abort = True
+            Application.OnThreadException(New System.ComponentModel.Win32Exception("Access denied"))
+            Assert.True(main.Visible AndAlso main.Enabled AndAlso Not splash.IsDisposed)
+            m_Abort = True
+            m_ExitAnswer = "OK"
+            Application.OnThreadException(New System.ComponentModel.Win32Exception("Access denied"))
+            Assert.True(main.IsDisposed AndAlso splash.IsDisposed)
         End Sub
     End Class
 End Namespace
