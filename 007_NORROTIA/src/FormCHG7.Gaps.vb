@@ -1,6 +1,6 @@
 ' Members that the pieces of FormCHG7 use and no piece declares, written from their callers.
-' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing), a
-' function hands back its first argument, and a Sub does nothing.
+' Where the callers show only a member's shape: a value holder is an Object left empty (Nothing) and a
+' Sub does nothing.
 Partial Class FormCHG7
     Friend NotInheritable Class WindowsUtil2008
         Public NotInheritable Class classfontname
@@ -56,8 +56,9 @@ Partial Class FormCHG7
         Public Shared column_Nom_DataCl As String = "S_No"
         Public Shared DBValuesIntialized As Object
     End Class
-    Friend Function NVLString(ParamArray args() As Object) As Object
-        Return If(args.Length > 0, args(0), Nothing)
+    ' A cell's value as text ("" when it holds none): its callers trim it.
+    Friend Function NVLString(ByVal value As Object) As String
+        Return NullToString(value)
     End Function
     Friend Sub BringFormToFront(ParamArray args() As Object)
     End Sub
