@@ -74,11 +74,11 @@ Public Module NullHelpers
         Return New String(text.Where(Function(c) Not Char.IsControl(c)).ToArray())
     End Function
 
-    ''' <summary>Nothing and DBNull give the default ("" when none is given); anything else is returned.</summary>
+    ''' <summary>Nothing and DBNull give the default ("" when none is given); anything else is returned, as text when the default is text.</summary>
     Public Function NVL(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If IsMissing(value) Then Return defaultValue
-        ' A calendar cell holds a Date; with a text default the caller reads it as text.
-        If TypeOf value Is Date AndAlso TypeOf defaultValue Is String Then Return CStr(value)
+        ' With a text default the caller reads the value as text (a calendar cell's Date, a reloaded amount).
+        If TypeOf defaultValue Is String AndAlso TypeOf value Is IConvertible Then Return CStr(value)
         Return value
     End Function
 
