@@ -342,7 +342,7 @@ Partial Class FormSH_6
         'btn_NView
         '
         Me.btn_NView.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_NView.Location = New System.Drawing.Point(1512, 589)
+        Me.btn_NView.Location = New System.Drawing.Point(388, 589)
         Me.btn_NView.Name = "btn_NView"
         Me.btn_NView.Size = New System.Drawing.Size(101, 29)
         Me.btn_NView.TabIndex = 18
@@ -368,7 +368,7 @@ Partial Class FormSH_6
         Me.btn_Close.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_Close.Location = New System.Drawing.Point(1625, 589)
+        Me.btn_Close.Location = New System.Drawing.Point(495, 589)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(96, 29)
         Me.btn_Close.TabIndex = 19
