@@ -14,24 +14,38 @@ Namespace Registers
 
         <Fact>
         Public Sub ChargeRegisterSavesARowWhoseDatesComeFromCalendarCells()
-            Dim frm = Open(New FormCHG7)
-            frm.sendoption(0, 0)
-            frm.Show()
-            Pump()
+            ' CHG-7 from its menu item, for the year asked; the charge typed cell by cell.
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            Dim frm = Launch(Of FormCHG7)("CHG_75ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
-            Dim row = grid.Rows(grid.Rows.Add())
-            row.Cells(1).Value = 1
-            row.Cells(2).Value = "CH-1"
-            row.Cells(3).Value = New Date(2026, 4, 1)
-            row.Cells(4).Value = New Date(2026, 4, 10)
-            row.Cells(7).Value = "500000"
+            Dim fill = Sub(row As Integer, name As String, amount As String)
+                           TypeIn(grid, row, 2, name)
+                           TypeIn(grid, row, 3, New Date(2026, 4, 1).ToString("d"))
+                           TypeIn(grid, row, 4, New Date(2026, 4, 10).ToString("d"))
+                           TypeIn(grid, row, 7, amount)
+                       End Sub
+            fill(0, "CH-1", "500000")
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM CHG_7")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
-            Assert.Equal(20260401L, CLng(saved.Rows(0)("Date_Creation")))
+            Assert.Equal({20260401L, 20260410L, 500000L}, {CLng(saved.Rows(0)("Date_Creation")), CLng(saved.Rows(0)("Date_Ragistrion")), CLng(saved.Rows(0)("Amount"))})
             ' Saved rows are listed again (the grid's own new row follows them).
             Assert.Equal("500000", CStr(grid.Rows(0).Cells(7).Value))
+            ' Reopened from its menu item, a charge added to the register saves with the one listed.
+            frm.Close()
+            frm = Launch(Of FormCHG7)("CHG_75ToolStripMenuItem")
+            grid = Member(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            fill(1, "CH-2", "250000")
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            saved = Rows("SELECT * FROM CHG_7 ORDER BY Amount")
+            Assert.True(2 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({20260410L, 250000L, 20260410L}, {CLng(saved.Rows(0)("Date_Ragistrion")), CLng(saved.Rows(0)("Amount")), CLng(saved.Rows(1)("Date_Ragistrion"))})
         End Sub
         <Fact>
         Public Sub ShareCertificateRegisterSavesAndListsItsRows()
@@ -196,13 +210,16 @@ Namespace Registers
             TypeIn(grid, 0, 2, "10")
             TypeIn(grid, 0, 4, New Date(2026, 7, 1).ToString("d"))
             TypeIn(grid, 0, 6, New Date(2026, 8, 1).ToString("d"))
-            Assert.True(Reachable(Field(Of Button)(frm, "btn_save")))
+            For Each b In {"btn_save", "btn_NView", "btn_Close"}
+                Assert.True(Reachable(Field(Of Button)(frm, b)), b)
+            Next
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM RegisterSH_6")
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal(20260701L, CLng(saved.Rows(0)("Date_on_which_the_Option_Vested")))
             Assert.Equal("10", CStr(grid.Rows(0).Cells(2).Value))
+            frm.Close()
             ' The Excel layout from the same menu item, for the period asked, writes the saved row.
             IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sh_6.xls"), IO.Path.Combine(Application.StartupPath, "sh_6.xls"), True)
             Answers(GetType(SelectFormat)) = Sub(f)
@@ -231,6 +248,17 @@ Namespace Registers
             Dim target = SaveAs("sh_6", "sh6.xls")
             Member(Of Button)(excel, "btn_export").PerformClick()
             Assert.Contains("R Iyer", IO.File.ReadAllText(target))
+            ' Reopened from its menu item, the listed rows save again with their dates and a row added.
+            Answers.Remove(GetType(SelectFormat))
+            frm = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
+            grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            TypeIn(grid, 2, 2, "30")
+            TypeIn(grid, 2, 4, New Date(2026, 10, 1).ToString("d"))
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            saved = Rows("SELECT * FROM RegisterSH_6 ORDER BY Id")
+            Assert.Equal({20260701L, 20260901L, 20261001L}, saved.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Date_on_which_the_Option_Vested"))))
+            Assert.Equal(20260801L, CLng(saved.Rows(0)("Date_on_which_the_Option_was_Exercised")))
         End Sub
         <Fact>
         Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
@@ -275,7 +303,7 @@ Namespace Registers
             ' The reopened entries save again as they stand.
             Member(Of Button)(frm, "btn_save").PerformClick()
             Pump()
-            Assert.Equal({"Group A", "Group B"}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name"))))
+            Assert.Equal({"Group A|20260807", "Group B|20260807"}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Issue_Date"))))
         End Sub
         <Fact>
         Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
