@@ -22,6 +22,7 @@ Partial Class FormCHG7
             Public NotInheritable Class Formularfj
                 Public Const ColumnId As String = "Id"
                 Public Const ColumnS_No As String = "S_No"
+                Public Const ColumnChargeId As String = "ChargeId"
                 Public Const ColumnDate_Creation As String = "Date_Creation"
                 Public Const Columndate_Ragistrion As String = "Date_Ragistrion"
                 Public Const Columnshort_dec_proCHARGE As String = "Short_Dec_pro_Chrg"

@@ -214,6 +214,7 @@ Public Class FormCHG7
                     Dim i As Integer = Me.grd__reg_FormCHG4.Rows.Add
                     Me.grd__reg_FormCHG4.Rows(RowIndex).Cells(0).Value = CStr(NVL(_row.Item(BusinessEntities.Classes.Formularfj.ColumnId), 0))
                     Me.grd__reg_FormCHG4.Rows(RowIndex).Cells(1).Value = CStr(NVL(_row.Item(BusinessEntities.Classes.Formularfj.ColumnS_No), [String].Empty))
+                    Me.grd__reg_FormCHG4.Rows(RowIndex).Cells(2).Value = CStr(NVL(_row.Item(BusinessEntities.Classes.Formularfj.ColumnChargeId), [String].Empty))
                     ' A stored date of 0 or less, or a null read as 0, shows as an empty cell. A
                     ' positive number is converted with NumberToDate and formatted with
                     ' Util23AC.formatshortdate.

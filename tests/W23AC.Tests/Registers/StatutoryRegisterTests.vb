@@ -46,6 +46,8 @@ Namespace Registers
             saved = Rows("SELECT * FROM CHG_7 ORDER BY Amount")
             Assert.True(2 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal({20260410L, 250000L, 20260410L}, {CLng(saved.Rows(0)("Date_Ragistrion")), CLng(saved.Rows(0)("Amount")), CLng(saved.Rows(1)("Date_Ragistrion"))})
+            ' The charge listed again keeps its name through the re-save.
+            Assert.Equal({"CH-2", "CH-1"}, {CStr(saved.Rows(0)("ChargeId")), CStr(saved.Rows(1)("ChargeId"))})
         End Sub
         <Fact>
         Public Sub ShareCertificateRegisterSavesAndListsItsRows()
