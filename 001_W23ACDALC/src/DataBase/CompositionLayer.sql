@@ -5589,7 +5589,6 @@ ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [Fin_year_rcv_date] DOUBLE GENERATED AL
 ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [summof_rec_credit] TEXT GENERATED ALWAYS AS ([Person_Name]) VIRTUAL;
 ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [amo_tot_ofcredit] DOUBLE GENERATED ALWAYS AS ([Amount]) VIRTUAL;
 ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [amo_int_payable] DOUBLE GENERATED ALWAYS AS ([Rate]) VIRTUAL;
--- h74
 -- Form 23 with its resolutions merged (cls_GenerateXML_FormMGT14.GenerateXml_ProReso): its XML layout, read as
 -- MasterDetail_MGT14's, the place, the date and the resolution's texts typed on the screen.
 CREATE TABLE [MasterDetail_MGT14_ProReso] ([id] INTEGER PRIMARY KEY AUTOINCREMENT, [Attibutes] TEXT COLLATE NOCASE, [Children] TEXT COLLATE NOCASE, [DataType] TEXT COLLATE NOCASE, [ElementName] TEXT COLLATE NOCASE, [Mandatory] TEXT COLLATE NOCASE, [MasterNamespace] TEXT COLLATE NOCASE, [SchemeName] TEXT COLLATE NOCASE, [SrNo] INT DEFAULT 0, [WidthPattern] TEXT COLLATE NOCASE);
