@@ -43,8 +43,6 @@ Partial Public Class frm_Form1A
         ' Stored only for later use: Chargement passes it to Afficher_Form1A_NonBloquant to show
         ' the saved declaration.
         IdForm1A = Form1A_ID
-        ' A filing opened from the chooser comes back into the form.
-        Afficher_Form1A_NonBloquant(IdForm1A)
         Call fill_info()
 
         Call Remplire_Lst_Option()

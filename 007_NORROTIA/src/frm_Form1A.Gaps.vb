@@ -108,6 +108,8 @@ Partial Class frm_Form1A
         Form1ATabControl.TabPages.Add(page)
         Form1ATabControl.Dock = DockStyle.Fill
         Form1ATabControl.BringToFront()
+        ' A filing opened from the chooser comes back into the form once each row holds its own choices.
+        Afficher_Form1A_NonBloquant(IdForm1A)
     End Sub
     Friend Function aGiaTri(ByVal value As Object, Optional ByVal defaultValue As Object = "") As Object
         If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue

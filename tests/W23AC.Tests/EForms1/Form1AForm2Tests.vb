@@ -21,7 +21,11 @@ Namespace EForms1
             AssertPlaced(Field(Of TextBox)(frm, "txtField17A")).Text = "Acme Private Limited"
             AssertPlaced(Field(Of TextBox)(frm, "txtField33")).Text = "Mumbai"
             AssertPlaced(Field(Of DateTimePicker)(frm, "dtpField01")).Value = New Date(2020, 4, 1)
-            Press(Field(Of RadioButton)(frm, "rdoGSMExemption_NoInformation"))
+            ' A choice of each kind, the charge one with Field34: each comes back on reopen.
+            Dim choices = {"rdoField02No", "drpChargeInMCA_Partiallysatisfied", "rdoGSMExemption_NoInformation", "rdoField12", "rdoField16B", "rdoField27Yes", "rdoField34", "rdoField40"}
+            For Each name In choices
+                Press(Field(Of RadioButton)(frm, name))
+            Next
             Press(Field(Of CheckBox)(frm, "chk_Save_Form1A"))
             Assert.Equal(1, Query("SELECT * FROM tblForm1A").Rows.Count)
             Dim details = Query("SELECT * FROM Form1A").Rows.Count
@@ -46,7 +50,9 @@ Namespace EForms1
             Assert.Equal("Acme Private Limited", Field(Of TextBox)(again, "txtField17A").Text)
             Assert.Equal("Thane", Field(Of TextBox)(again, "txtField33").Text)
             Assert.Equal(New Date(2020, 4, 1), Field(Of DateTimePicker)(again, "dtpField01").Value.Date)
-            Assert.True(AssertPlaced(Field(Of RadioButton)(again, "rdoGSMExemption_NoInformation")).Checked)
+            For Each name In choices
+                Assert.True(AssertPlaced(Field(Of RadioButton)(again, name)).Checked, name)
+            Next
 
             ' A second save updates the filing rather than adding one, and it stays in the list.
             Field(Of TextBox)(again, "txtField33").Text = "Pune"
