@@ -31,9 +31,9 @@ Namespace LiveUpdate
             Dim madeConfig As Boolean = Not Directory.Exists(ConfigDir), madeTemp As Boolean = Not Directory.Exists(TempDir)
             Directory.CreateDirectory(ConfigDir)
             Directory.CreateDirectory(TempDir)
-            File.Copy(Shipped, Path.Combine(ConfigDir, "23Acliveupdate.xml"), True)
-            If downloaded IsNot Nothing Then File.WriteAllText(Path.Combine(TempDir, "23Acliveupdate.xml"), downloaded)
             Try
+                File.Copy(Shipped, Path.Combine(ConfigDir, "23Acliveupdate.xml"), True)
+                If downloaded IsNot Nothing Then File.WriteAllText(Path.Combine(TempDir, "23Acliveupdate.xml"), downloaded)
                 work()
             Finally
                 File.Delete(Path.Combine(ConfigDir, "23Acliveupdate.xml"))
