@@ -97,6 +97,28 @@ Namespace LiveUpdate
                       End Sub)
         End Sub
 
+        ' The video update (008, MCAVU.Form1) compares the shipped installed video list with the downloaded one.
+        <Fact>
+        Public Sub VideoUpdateFindsANewerVideoAgainstTheShippedList()
+            Dim tempVideo As String = Path.Combine(Application.StartupPath, "23ACTempVideo")
+            Dim madeConfig As Boolean = Not Directory.Exists(ConfigDir), madeTemp As Boolean = Not Directory.Exists(tempVideo)
+            Directory.CreateDirectory(ConfigDir)
+            Directory.CreateDirectory(tempVideo)
+            Try
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "23ACConfig", "23AcVideoUpdate.xml"), Path.Combine(ConfigDir, "23AcVideoUpdate.xml"), True)
+                File.WriteAllText(Path.Combine(tempVideo, "23AcVideoUpdate.xml"), "<Setting><video1>1.0</video1><video2>0.0</video2><video3>0.0</video3><video4>0.0</video4>" &
+                                  "<video5>0.0</video5><video6>0.0</video6><video7>0.0</video7><video8>0.0</video8></Setting>")
+                Using form As New MCAVU.Form1()
+                    Assert.True(CBool(GetType(MCAVU.Form1).GetMethod("compareXML", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)))
+                End Using
+            Finally
+                File.Delete(Path.Combine(ConfigDir, "23AcVideoUpdate.xml"))
+                File.Delete(Path.Combine(tempVideo, "23AcVideoUpdate.xml"))
+                If madeConfig Then Directory.Delete(ConfigDir)
+                If madeTemp Then Directory.Delete(tempVideo)
+            End Try
+        End Sub
+
         <Fact>
         Public Sub UnpackReplacesTheInstalledFileWithTheZippedOne()
             Dim dir As String = Path.Combine(Path.GetTempPath(), "lu-" & Guid.NewGuid().ToString("N"))
