@@ -349,10 +349,8 @@ Public Class FormSH_3
     ''' range handed in by sendoption, but only when both numbers are positive.
     ''' </summary>
     Private Sub FormSH_3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' The grid's dates are written day first (dd/MM/yy) and read back with CDate: the screen runs
-        ' under a day-first culture while it is open, and the culture it found comes back after.
-        m_Culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        ' The grid's dates are written day first (dd/MM/yy) and read back with CDate.
+        RunDayFirst(Me)
         Me.WindowState = FormWindowState.Maximized
 
         BackgroundWorker1.RunWorkerAsync()
@@ -427,11 +425,6 @@ Public Class FormSH_3
             row.Cells(1).Value = CStr(I)
             I += 1
         Next
-    End Sub
-
-    Private m_Culture As Globalization.CultureInfo
-    Private Sub FormSH_3_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        If m_Culture IsNot Nothing Then Threading.Thread.CurrentThread.CurrentCulture = m_Culture
     End Sub
 
     ''' <summary>

@@ -126,10 +126,8 @@ Public Class FormSH_6
     ''' after this handler returns rather than inside it.
     ''' </summary>
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The grid's dates are written day first (dd/MM/yyyy) and read back with CDate: the screen runs
-        ' under a day-first culture while it is open, and the culture it found comes back after.
-        m_Culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        ' The grid's dates are written day first (dd/MM/yyyy) and read back with CDate.
+        RunDayFirst(Me)
         Me.WindowState = FormWindowState.Maximized
         If _dtt_to > 0 And _dt_from > 0 Then
             dtp_from.Value = NumberToDate(_dt_from)
@@ -339,11 +337,6 @@ Public Class FormSH_6
             Fname = Fname + 2
         Next
 
-    End Sub
-
-    Private m_Culture As Globalization.CultureInfo
-    Private Sub FormSH_6_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        If m_Culture IsNot Nothing Then Threading.Thread.CurrentThread.CurrentCulture = m_Culture
     End Sub
 
     ''' <summary>

@@ -46,6 +46,39 @@ Public Module FormHelpers
         If gg_MdiMain IsNot Nothing AndAlso Not frm.IsMdiContainer Then frm.MdiParent = gg_MdiMain
     End Sub
 
+    ' The open screens that write their dates day first, and the culture the program started under.
+    Private ReadOnly m_DayFirstScreens As New List(Of Form)
+    Private m_ProgramCulture As Globalization.CultureInfo
+    Private m_WatchedMdi As Form
+
+    ''' <summary>
+    ''' A screen that writes its dates day first and reads them back with CDate (SH-3, SH-6) runs
+    ''' under en-GB from its Load on and whenever it is the active screen of its MDI window; a screen
+    ''' opening, and any other screen or none being active, runs under the program's own culture,
+    ''' however many such screens are open and in whatever order they close.
+    ''' </summary>
+    Public Sub RunDayFirst(ByVal frm As Form)
+        If m_ProgramCulture Is Nothing Then m_ProgramCulture = Threading.Thread.CurrentThread.CurrentCulture
+        m_DayFirstScreens.Add(frm)
+        AddHandler frm.Disposed, Sub(s, e)
+                                     m_DayFirstScreens.Remove(frm)
+                                     If m_DayFirstScreens.Count = 0 Then Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+                                 End Sub
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        ' Mono raises no Activated/Deactivate for maximised MDI screens: the MDI window's events are followed.
+        If frm.MdiParent Is Nothing OrElse frm.MdiParent Is m_WatchedMdi Then Return
+        m_WatchedMdi = frm.MdiParent
+        Dim client As MdiClient = m_WatchedMdi.Controls.OfType(Of MdiClient)().First()
+        AddHandler m_WatchedMdi.MdiChildActivate, AddressOf FollowActiveScreen
+        AddHandler client.ControlRemoved, AddressOf FollowActiveScreen
+        AddHandler client.ControlAdded, Sub(s, e) Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+    End Sub
+
+    Private Sub FollowActiveScreen(ByVal sender As Object, ByVal e As EventArgs)
+        Dim active As Form = DirectCast(DirectCast(sender, Control).TopLevelControl, Form).ActiveMdiChild
+        Threading.Thread.CurrentThread.CurrentCulture = If(m_DayFirstScreens.Contains(active), New Globalization.CultureInfo("en-GB"), m_ProgramCulture)
+    End Sub
+
     ' Date patterns offered for the documents' dates.
     Private ReadOnly DatePatterns As String() = {"dd/MM/yyyy", "dd-MM-yyyy", "dd.MM.yyyy", "dd MMM yyyy", "dd MMMM yyyy", "MMMM dd, yyyy", "MM/dd/yyyy", "yyyy-MM-dd"}
 

@@ -265,6 +265,7 @@ Namespace Registers
         <Fact>
         Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
             ' SH-3 from its menu item, on an empty register.
+            Dim start = Globalization.CultureInfo.CurrentCulture
             Dim frm = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
             Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
             TypeIn(grid, 0, 2, "Group A")
@@ -306,6 +307,30 @@ Namespace Registers
             Member(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Assert.Equal({"Group A|20260807", "Group B|20260807"}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Issue_Date"))))
+            ' SH-6 opened beside it and SH-3 closed first: SH-6 still reads its dates day first, as it writes them.
+            Dim sh6 = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
+            frm.Activate()
+            Field(Of Button)(frm, "btn_Close").PerformClick()
+            Pump()
+            grid = Member(Of DataGridView)(sh6, "grd__reg_FormSH2")
+            TypeIn(grid, 0, 2, "10")
+            TypeIn(grid, 0, 4, New Date(2023, 10, 1).ToString("d"))
+            TypeIn(grid, 0, 6, "16/10/2023")
+            Field(Of Button)(sh6, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({"20231001|20231016"}, Rows("SELECT * FROM RegisterSH_6").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Date_on_which_the_Option_Vested")) & "|" & CStr(r("Date_on_which_the_Option_was_Exercised"))))
+            ' With both closed, another screen (CHG-7) reads a date as the program's own culture writes it.
+            Field(Of Button)(sh6, "btn_Close").PerformClick()
+            Dim chg = Launch(Of FormCHG7)("CHG_75ToolStripMenuItem")
+            grid = Member(Of DataGridView)(chg, "grd__reg_FormCHG4")
+            TypeIn(grid, 0, 2, "CH-1")
+            TypeIn(grid, 0, 3, New Date(2023, 6, 1).ToString("d"))
+            TypeIn(grid, 0, 4, New Date(2023, 6, 5).ToString("d", start))
+            TypeIn(grid, 0, 7, "500000")
+            Field(Of Button)(chg, "btn_save").PerformClick()
+            Pump()
+            Assert.True(1 = Rows("SELECT * FROM CHG_7").Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal(20230605L, CLng(Rows("SELECT * FROM CHG_7").Rows(0)("Date_Ragistrion")))
         End Sub
         <Fact>
         Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
