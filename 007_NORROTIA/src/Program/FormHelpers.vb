@@ -65,18 +65,24 @@ Public Module FormHelpers
                                      If m_DayFirstScreens.Count = 0 Then Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
                                  End Sub
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-        ' Mono raises no Activated/Deactivate for maximised MDI screens: the MDI window's events are followed.
         If frm.MdiParent Is Nothing OrElse frm.MdiParent Is m_WatchedMdi Then Return
+        ' Mono tells a switch of screens by the Activated of the one now active (Ctrl+F6, a click) or by
+        ' the MDI area losing one (a close); a screen being added opens under the program's culture.
         m_WatchedMdi = frm.MdiParent
+        For Each child As Form In m_WatchedMdi.MdiChildren
+            AddHandler child.Activated, AddressOf FollowActiveScreen
+        Next
         Dim client As MdiClient = m_WatchedMdi.Controls.OfType(Of MdiClient)().First()
-        AddHandler m_WatchedMdi.MdiChildActivate, AddressOf FollowActiveScreen
         AddHandler client.ControlRemoved, AddressOf FollowActiveScreen
-        AddHandler client.ControlAdded, Sub(s, e) Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+        AddHandler client.ControlAdded, Sub(s, e)
+                                            Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+                                            AddHandler DirectCast(e.Control, Form).Activated, AddressOf FollowActiveScreen
+                                        End Sub
     End Sub
 
     Private Sub FollowActiveScreen(ByVal sender As Object, ByVal e As EventArgs)
-        Dim active As Form = DirectCast(DirectCast(sender, Control).TopLevelControl, Form).ActiveMdiChild
-        Threading.Thread.CurrentThread.CurrentCulture = If(m_DayFirstScreens.Contains(active), New Globalization.CultureInfo("en-GB"), m_ProgramCulture)
+        Dim day As Boolean = m_DayFirstScreens.Contains(m_WatchedMdi.ActiveMdiChild)
+        Threading.Thread.CurrentThread.CurrentCulture = If(day, New Globalization.CultureInfo("en-GB"), m_ProgramCulture)
     End Sub
 
     ' Date patterns offered for the documents' dates.
