@@ -5592,13 +5592,9 @@ ALTER TABLE [tbl_RegisterMBP] ADD COLUMN [amo_int_payable] DOUBLE GENERATED ALWA
 -- Form 23 with its resolutions merged (cls_GenerateXML_FormMGT14.GenerateXml_ProReso): its XML layout, read as
 -- MasterDetail_MGT14's, the place, the date and the resolution's texts typed on the screen.
 CREATE TABLE [MasterDetail_MGT14_ProReso] ([id] INTEGER PRIMARY KEY AUTOINCREMENT, [Attibutes] TEXT COLLATE NOCASE, [Children] TEXT COLLATE NOCASE, [DataType] TEXT COLLATE NOCASE, [ElementName] TEXT COLLATE NOCASE, [Mandatory] TEXT COLLATE NOCASE, [MasterNamespace] TEXT COLLATE NOCASE, [SchemeName] TEXT COLLATE NOCASE, [SrNo] INT DEFAULT 0, [WidthPattern] TEXT COLLATE NOCASE);
+INSERT INTO [MasterDetail_MGT14_ProReso] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo])
+  SELECT [ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo] FROM [MasterDetail_MGT14] WHERE [SrNo] <= 6 ORDER BY [SrNo];
 INSERT INTO [MasterDetail_MGT14_ProReso] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo]) VALUES
-  ('FormMGT14', '0', NULL, NULL, NULL, NULL, 1),
-  ('DataInput3', '2', '1', 'tblForm23', 'DataInput3', '1', 2),
-  ('DataInput4', '2', '1', 'tblForm23', 'DataInput4', '3', 3),
-  ('DataInput6', '2', '1', 'tblForm23', 'DataInput6', '1', 4),
-  ('DataInput9', '2', '1', 'tblForm23', 'DataInput9', '1', 5),
-  ('DataInput10', '2', '1', 'tblForm23', 'DataInput10', '1', 6),
   ('FormMGT14', '1', NULL, NULL, NULL, NULL, 7),
   ('iXBRL', '1', NULL, NULL, NULL, NULL, 8);
 -- Form 1A's XML (Cls_GenrateXML_FormINC1): the filing's detail rows (Form1A) give each answer, saved under its
