@@ -6,7 +6,21 @@ Partial Class FORMDPT_3
     End Sub
     Friend WithEvents cb_01_09_1_1_I_2 As New WebControl.WebCombo
     Friend WithEvents cb_01_09_1_1_II_2 As New WebControl.WebCombo
-    Friend Sub CheckValueNum(ByVal arg1 As Object, ByVal arg2 As Object)
+    ' A whole number is queued in FlagC1, as LoadValueInteger reads it back; see CheckValue.
+    Friend Sub CheckValueNum(ByVal e As Label, ByVal i As Object)
+        If bll IsNot Nothing AndAlso TypeOf i Is TextBox Then LoadInteger(e, DirectCast(i, TextBox))
+    End Sub
+    ' Queues the box's value as a statement row keyed by its label's Tag while a save stages its rows
+    ' (SetTextValue also runs as _2307 is typed in, when none is staged); a box the form lacks is passed by.
+    Friend Sub CheckValue(ByVal e As Label, ByVal i As Object)
+        If bll Is Nothing Then Return
+        If TypeOf i Is WebControl.WebCombo Then
+            LoadCombo(e, DirectCast(i, WebControl.WebCombo))
+        ElseIf TypeOf i Is DateTimePicker Then
+            LoadDateB(e, DirectCast(i, DateTimePicker))
+        ElseIf TypeOf i Is TextBox Then
+            LoadStringB(e, DirectCast(i, TextBox))
+        End If
     End Sub
     ' The statement rows are picked by element name (a label's Tag) and, for a position, by FlagC1.
     Friend Const CLOSE_KUTIP As String = "'"
@@ -45,15 +59,10 @@ Partial Class FORMDPT_3
     Friend Sub GetValeuTxt()
         Dim items As Control() = StatementItems()
         For n As Integer = 0 To items.Length - 1 Step 2
-            Dim lbl As Label = DirectCast(items(n), Label)
-            If TypeOf items(n + 1) Is WebControl.WebCombo Then
-                LoadCombo(lbl, DirectCast(items(n + 1), WebControl.WebCombo))
-            ElseIf TypeOf items(n + 1) Is DateTimePicker Then
-                LoadDateB(lbl, DirectCast(items(n + 1), DateTimePicker))
-            ElseIf items(n + 1) Is txtDPT_01 OrElse items(n + 1) Is txtDPT_40 Then
-                LoadInteger(lbl, DirectCast(items(n + 1), TextBox))
+            If items(n + 1) Is txtDPT_01 OrElse items(n + 1) Is txtDPT_40 Then
+                CheckValueNum(DirectCast(items(n), Label), items(n + 1))
             Else
-                LoadStringB(lbl, DirectCast(items(n + 1), TextBox))
+                CheckValue(DirectCast(items(n), Label), items(n + 1))
             End If
         Next
     End Sub
@@ -70,25 +79,35 @@ Partial Class FORMDPT_3
             lblDPT_38, dtpDPT_38, lblDPT_39, txtDPT_39, lblDPT_40, txtDPT_40, lblDPT_41, txtDPT_41, lblDPT_43, cb_01_09_1_1_II_2,
             lblDPT_44, txtDPT_44, lblDPT_45, cbTaxOffice_01_02_BagianA}
     End Function
-    ' Places the items a row each in three columns, every box beside its label (captioned with its key;
-    ' the lists, whose items come from a table no caller names, stay off the screen), and Save, Close
-    ' and the box whose text starts the XML under them.
+    ' The boxes SetTextValue saves besides the items, each after its label, keyed DPT_46 on in its order.
+    Private Function CheckedItems() As Control()
+        Return New Control() {Label132, DTT2, Label133, DTOK, Label134, DTT1, Label123, _2308, Label120, _2306,
+            Label118, _2305, Label117, _2307, Label116, _2303, Label136, _2304, Label140, TxtC11, Label143, TxtRm,
+            Label23, TxtC01, Label128, TxtComment, Label158, DTOpCode, Label161, TxtC21, Label162, TxtC31, Label163, DTT3}
+    End Function
+    ' Places the items and then those boxes a row each in four columns, every box beside its label
+    ' (captioned with its key; the lists, whose items come from a table no caller names, stay off the
+    ' screen), and Save, Close and the box whose text starts the XML under them.
     Private Sub PlaceItems()
-        Dim items As Control() = StatementItems()
+        Dim checked As Control() = CheckedItems()
+        For n As Integer = 0 To checked.Length - 1 Step 2
+            checked(n).Tag = "DPT_" & (46 + n \ 2)
+        Next
+        Dim items As Control() = StatementItems().Concat(checked).ToArray()
         Dim row As Integer = 0
         For n As Integer = 0 To items.Length - 1 Step 2
             If TypeOf items(n + 1) Is WebControl.WebCombo Then Continue For
-            Dim x As Integer = 12 + (row \ 14) * 360, y As Integer = 12 + (row Mod 14) * 30
+            Dim x As Integer = 12 + (row \ 15) * 285, y As Integer = 12 + (row Mod 15) * 30
             items(n).Text = CStr(items(n).Tag)
-            items(n).SetBounds(x, y + 3, 70, 20)
-            items(n + 1).SetBounds(x + 75, y, 260, 22)
+            items(n).SetBounds(x, y + 3, 60, 20)
+            items(n + 1).SetBounds(x + 64, y, 210, 22)
             Controls.AddRange({items(n), items(n + 1)})
             row += 1
         Next
-        btn_save.Text = "Save" : btn_save.SetBounds(12, 440, 90, 28)
-        CancelBox.Text = "Close" : CancelBox.SetBounds(112, 440, 90, 28)
-        Label39.Text = "XML as of" : Label39.SetBounds(222, 446, 80, 20)
-        txtasof9.SetBounds(312, 443, 150, 22)
+        btn_save.Text = "Save" : btn_save.SetBounds(12, 470, 90, 28)
+        CancelBox.Text = "Close" : CancelBox.SetBounds(112, 470, 90, 28)
+        Label39.Text = "XML as of" : Label39.SetBounds(222, 476, 80, 20)
+        txtasof9.SetBounds(312, 473, 150, 22)
         Controls.AddRange({btn_save, CancelBox, Label39, txtasof9})
     End Sub
     ' The BLL a save stages its rows in (SetMasterTable makes it, the row helpers fill it, Insert sends it).
@@ -268,8 +287,19 @@ Partial Class FORMDPT_3
     Friend WithEvents txtDPT_41 As New TextBox
     Friend WithEvents txtDPT_44 As New TextBox
     Friend TxtHeader As Object
+    ' loadData's items, then the boxes SetTextValue saves, each from its key's row.
     Friend Sub VoTxtLoad()
         loadData()
+        Dim items As Control() = CheckedItems()
+        For n As Integer = 0 To items.Length - 1 Step 2
+            If TypeOf items(n + 1) Is DateTimePicker Then
+                LoadValueDateB(DirectCast(items(n), Label), DirectCast(items(n + 1), DateTimePicker))
+            ElseIf items(n + 1) Is TxtC21 Then
+                LoadValueInteger(DirectCast(items(n), Label), TxtC21)
+            Else
+                LoadValueString(DirectCast(items(n), Label), DirectCast(items(n + 1), TextBox))
+            End If
+        Next
     End Sub
     Friend Const ZERO As Integer = 0
 End Class

@@ -26,6 +26,18 @@ Namespace EForms2
             For Each c As Control In {paidUp, item20, save}
                 Assert.True(f.ClientRectangle.Contains(c.Bounds) AndAlso c.Width > 0 AndAlso c.Parent Is f, f.ClientRectangle.ToString() & c.Bounds.ToString())
             Next
+            ' The boxes SetTextValue saves (keys DPT_46 on): each shown where a user reaches it, not under
+            ' another control, and typed into; _2307 runs SetTextValue as it is typed in.
+            Dim names = {"DTT2", "DTOK", "DTT1", "_2308", "_2306", "_2305", "_2307", "_2303", "_2304", "TxtC11", "TxtRm",
+                         "TxtC01", "TxtComment", "DTOpCode", "TxtC21", "TxtC31", "DTT3"}
+            For i = 0 To names.Length - 1
+                Dim b = Member(Of Control)(f, names(i))
+                Assert.True(b.Parent Is f AndAlso f.ClientRectangle.Contains(b.Bounds), names(i) & " is not on the screen")
+                AssertPlaced(b)
+                Assert.False(b.Parent.Controls.Cast(Of Control)().Any(Function(s) s IsNot b AndAlso s.Visible AndAlso s.Bounds.Contains(b.Bounds) AndAlso
+                    b.Parent.Controls.GetChildIndex(s) < b.Parent.Controls.GetChildIndex(b)), names(i) & " is covered")
+                If TypeOf b Is DateTimePicker Then DirectCast(b, DateTimePicker).Value = New Date(2020, 1, 1 + i) Else b.Text = CStr(100 + i)
+            Next
             paidUp.Text = "1000"
             Member(Of TextBox)(f, "tbl_01_31h_1_2_3").Text = "250"
             item20.Text = "Bank of Baroda"
@@ -36,6 +48,11 @@ Namespace EForms2
             Assert.Contains(m_Closed, Function(m) m.Contains("firma corezpondentului bancar"))
             Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
             Assert.Equal("Bank of Baroda", Rows("SELECT DataInput FROM From_DPT3 WHERE ElementName = 'DPT_20'").Rows(0)(0))
+            For i = 0 To names.Length - 1
+                Dim row = Rows("SELECT DataInput, FlagC1 FROM From_DPT3 WHERE ElementName = 'DPT_" & (46 + i) & "'").Rows(0)
+                Dim saved = CStr(row(If(names(i) = "TxtC21", 1, 0)))
+                If names(i).StartsWith("DT") Then Assert.NotEqual("", saved) Else Assert.Equal(CStr(100 + i), saved)
+            Next
             f.Close()
 
             launch()
@@ -51,6 +68,10 @@ Namespace EForms2
             m_UnderTest.Add(g)
             Assert.Equal("Bank of Baroda", Member(Of TextBox)(g, "txtDPT_20").Text)
             Assert.Equal("750", Member(Of TextBox)(g, "tbl_01_31m_1_2_3").Text)
+            For i = 0 To names.Length - 1
+                Dim b = Member(Of Control)(g, names(i))
+                If TypeOf b Is DateTimePicker Then Assert.Equal(New Date(2020, 1, 1 + i), DirectCast(b, DateTimePicker).Value.Date) Else Assert.Equal(CStr(100 + i), b.Text)
+            Next
 
             ' Typing into its "XML as of" box writes the return shown into the day's folder.
             Dim xml = Path.Combine(Application.StartupPath, "INTERBANK_XML", Date.Now.ToString("ddMMyyyy"), "UTG.xml")
