@@ -50,8 +50,8 @@ Namespace EForms2
             Assert.Equal("Bank of Baroda", Rows("SELECT DataInput FROM From_DPT3 WHERE ElementName = 'DPT_20'").Rows(0)(0))
             For i = 0 To names.Length - 1
                 Dim row = Rows("SELECT DataInput, FlagC1 FROM From_DPT3 WHERE ElementName = 'DPT_" & (46 + i) & "'").Rows(0)
-                Dim saved = CStr(row(If(names(i) = "TxtC21", 1, 0)))
-                If names(i).StartsWith("DT") Then Assert.NotEqual("", saved) Else Assert.Equal(CStr(100 + i), saved)
+                Dim typed = If(names(i).StartsWith("DT"), New Date(2020, 1, 1 + i).ToString("yyyyMMdd"), CStr(100 + i))
+                Assert.Equal(typed, CStr(row(If(names(i) = "TxtC21", 1, 0))))
             Next
             f.Close()
 
