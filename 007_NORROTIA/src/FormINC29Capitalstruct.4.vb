@@ -195,7 +195,7 @@ Partial Public Class FormINC29Capitalstruct
     ''' CheckMod shows its own warning and moves focus to the offending box. Nothing is saved unless
     ''' every check passes.
     ''' </summary>
-    Private Sub SaveForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSimpan.Click
+    Private Sub SaveForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnverify1.Click
 
         If CheckMod() Then
             SimpanData()

@@ -156,7 +156,7 @@ Partial Class FormINC29ParposedName
         Me.GroupBox1.Controls.Add(Me.lbl_particulars)
         Me.GroupBox1.Location = New System.Drawing.Point(4, 11)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(702, 251)
+        Me.GroupBox1.Size = New System.Drawing.Size(1010, 380)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -1061,7 +1061,7 @@ Partial Class FormINC29ParposedName
         Me.btn_save.Font = New System.Drawing.Font("Arial Black", 8.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_save.Location = New System.Drawing.Point(582, 265)
+        Me.btn_save.Location = New System.Drawing.Point(582, 397)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(71, 26)
         Me.btn_save.TabIndex = 284
@@ -1074,7 +1074,7 @@ Partial Class FormINC29ParposedName
         Me.btn_Close.Font = New System.Drawing.Font("Arial Black", 8.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(662, 265)
+        Me.btn_Close.Location = New System.Drawing.Point(662, 397)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(67, 26)
         Me.btn_Close.TabIndex = 293
@@ -1089,7 +1089,7 @@ Partial Class FormINC29ParposedName
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(710, 294)
+        Me.ClientSize = New System.Drawing.Size(1018, 429)
         Me.Controls.Add(Me.btn_save)
         Me.Controls.Add(Me.btn_Close)
         Me.Controls.Add(Me.GroupBox1)

@@ -88,13 +88,29 @@ Namespace EForms2
             Return DirectCast(p.GetValue(form), T)
         End Function
 
-        ''' <summary>The control shows with a size, inside its container's client area, up to the form.</summary>
+        ''' <summary>
+        ''' The control shows with a size, inside its container's client area (a scrolling page's whole
+        ''' area), up to the form, and at each level no control in front of it holds its middle (where a
+        ''' user clicks).
+        ''' </summary>
         Protected Shared Sub AssertPlaced(ByVal c As Control)
             Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0, c.Name)
+            Dim name = c.Name, middle As New Drawing.Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2)
             While c.Parent IsNot Nothing AndAlso Not TypeOf c Is Form
-                Assert.True(New Drawing.Rectangle(Drawing.Point.Empty, c.Parent.DisplayRectangle.Size).Contains(c.Bounds), c.Name)
-                c = c.Parent
+                Dim p = c.Parent, at = middle, page = TryCast(p, ScrollableControl)
+                Assert.True(If(page IsNot Nothing AndAlso page.AutoScroll, New Drawing.Rectangle(Drawing.Point.Empty, p.DisplayRectangle.Size), p.ClientRectangle).Contains(c.Bounds), c.Name)
+                Dim over = p.Controls.Cast(Of Control)().Take(p.Controls.GetChildIndex(c)).FirstOrDefault(Function(s) s.Visible AndAlso s.Bounds.Contains(at))
+                Assert.True(over Is Nothing, name & " lies under " & over?.Name)
+                middle.Offset(p.Left, p.Top)
+                c = p
             End While
+        End Sub
+
+        ''' <summary>A user's click on a button placed where a user can reach it.</summary>
+        Protected Shared Sub Press(ByVal b As Button)
+            AssertPlaced(b)
+            b.PerformClick()
+            Pump()
         End Sub
 
         ''' <summary>Rows of a table in the temp database.</summary>

@@ -35,24 +35,30 @@ Namespace EForms2
             Dim f = Open(New FormINC29ParposedName)
             f.Sendoption()
             Pump()
-            Field(Of Button)(f, "btn_save").PerformClick()
+            Press(Field(Of Button)(f, "btn_save"))
             Assert.Contains(m_Closed, Function(m) m.Contains("other state language"))
             Assert.Equal(0, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
-            Field(Of TextBox)(f, "Txt_prposed").Text = "Acme Widgets"
-            For Each n In {"rub_parmotorN", "rub_IncN", "rub_apporbalNo", "rub_basedN"}
+            For Each n In {"rub_parmotorN", "rub_IncN", "rub_apporbalNo", "rub_basedY"}
                 Field(Of RadioButton)(f, n).Checked = True
             Next
-            Field(Of Button)(f, "btn_save").PerformClick()
-            Pump()
+            ' The boxes the check asks for and the save writes, typed where a user sees them.
+            Dim entries = {"Txt_prposed=Acme Widgets", "Txt_signifince=Widgets made here", "Txt_staterr=Acme Yantra", "Txt_Spacify=Acme Tools", "Txt_Finish=Sister firm"}
+            For Each entry In entries
+                Dim box = Field(Of TextBox)(f, entry.Split("="c)(0))
+                AssertPlaced(box)
+                box.Text = entry.Split("="c)(1)
+            Next
+            Press(Field(Of Button)(f, "btn_save"))
             f.Close()
-            Dim saved = Rows("SELECT Fyear FROM Tbl_27INC")
+            Dim saved = Rows("SELECT Fyear, DataInput FROM Tbl_27INC")
             Assert.Equal(14, saved.Rows.Count)
             Assert.All(saved.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(2023.0, CDbl(r("Fyear"))))
+            Assert.Contains("Widgets made here", saved.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("DataInput"))))
 
             Dim g = Open(New FormINC29ParposedName)
             g.Sendoption()
             Pump()
-            Assert.Equal("Acme Widgets", Field(Of TextBox)(g, "Txt_prposed").Text)
+            Assert.Equal(String.Join("|", entries), String.Join("|", entries.Select(Function(e) e.Split("="c)(0) & "=" & Field(Of TextBox)(g, e.Split("="c)(0)).Text)))
             Assert.True(Field(Of RadioButton)(g, "rub_IncN").Checked)
         End Sub
 
@@ -89,26 +95,34 @@ Namespace EForms2
             Dim f As New FormINC29Capitalstruct
             f.SendOption()
             Open(f)
-            Member(Of Button)(f, "ButtonSimpan").PerformClick()
-            Pump()
+            ' The screen is built once, and each box its check reads and its save writes is one a user can type into.
+            Assert.Single(f.Controls.Find("btnverify1", True))
+            For Each n In {"TextCapitalSdm", "txtBanyaknyaSahamBermodal", "TextModalDisetorBanyaknyaSahamBermodal", "TextBanyaknyaSahamDisetor", "TextJumlahNominalPerLembarSaham",
+                           "TextModalDisetorJumlahNominalLembarSaham", "TextNominalSahamDisetor", "TextModalditempatkulturKola", "TextModalDisetorModaldiluarSahamModal",
+                           "TextModalDisetorModalDitempatkanSahamBermodal", "TextTotalPenyertaan", "Textpenuhi", "TextModalDisetorpenuhi", "TextModalDisetordaritabungan",
+                           "TextModalDisetordarideposito", "Textpenyertaanlainnya", "TextModalDisetordaridepositototal", "TextShahamdiperdagangkan", "TextSahamtidakditerbitkan",
+                           "TextModaldisetorpenuhiBentukaset", "TextBentukAsetnya"}
+                AssertPlaced(Member(Of TextBox)(f, n))
+            Next
+            Dim save = Member(Of Button)(f, "btnverify1")
+            Press(save)
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please enter the capital."))
             Member(Of TextBox)(f, "txtBanyaknyaSahamBermodal").Text = "100"
             Member(Of TextBox)(f, "TextJumlahNominalPerLembarSaham").Text = "10"
-            Member(Of Button)(f, "ButtonSimpan").PerformClick()
-            Pump()
+            Member(Of TextBox)(f, "TextBanyaknyaSahamDisetor").Text = "40"
+            Press(save)
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Record saved successfully."))
             Dim saved = Rows("SELECT TagValue, Tagvalue1, DataInput FROM Tbl_27INC WHERE Fyear = 2023")
             Assert.Equal(21, saved.Rows.Count)
             Assert.Equal("1000", CStr(saved.Select("TagValue = '15'")(0)("DataInput")))
             ' A second save updates the same rows.
-            Member(Of Button)(f, "ButtonSimpan").PerformClick()
-            Pump()
+            Press(save)
             Assert.Equal(21, Rows("SELECT * FROM Tbl_27INC").Rows.Count)
             f.Close()
             Dim g As New FormINC29Capitalstruct
             g.SendOption()
             Open(g)
-            Assert.Equal("1000", Member(Of TextBox)(g, "TextCapitalSdm").Text)
+            Assert.Equal("1000|40", Member(Of TextBox)(g, "TextCapitalSdm").Text & "|" & Member(Of TextBox)(g, "TextBanyaknyaSahamDisetor").Text)
         End Sub
         <Fact>
         Public Sub NonIndividualSubscriberIsAddedShownWhenChosenAndUpdated()
