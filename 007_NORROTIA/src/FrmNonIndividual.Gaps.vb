@@ -80,7 +80,9 @@ Partial Class FrmNonIndividual
     Friend Function Qualification(ParamArray args() As Object) As Object
         Return If(args.Length > 0, args(0), Nothing)
     End Function
+    ' With no subscriber chosen, the checked entries are added as a new one (the add's code, btnCreate_Click).
     Friend Sub NonIndUpdate(ParamArray args() As Object)
+        btnCreate_Click()
     End Sub
     Friend NotInheritable Class objvariables
         Public NotInheritable Class AppMode
@@ -133,6 +135,13 @@ Partial Class FrmNonIndividual
         "txtRegistAddLine1 txtRegistAddLine2 cmbRegisterCity txtIndiPhoneRegister txtRegisterPhone CmbRegisterCountry txtRegisterFax " &
         "txtNonRegisterPin txtRegisteEmail txtAuthPrsnLine1 txtAuthPrsnLine2 txtPhonecod txtAuthPrsnPhone TxtAuthPrsnCity " &
         "txtAuthPrsnFax txtAuthPrsnEmail txtAuthPrsnMobile txtnoindPin").Split(" "c)
+    ' The entries ValidateOwnershipData asks for before btnSave and cmdUpdateAuth save (its city and country are
+    ' the add's txtCity and cmbCountry); those it shows on DefaultData's footnote and ownership pages.
+    Private ReadOnly m_OwnershipBoxes() As String = ("cmbPhoneType txtAreaCode txtLocalNo txtExt txtFromTime cmbOwnershipValueAbs " &
+        "txtOwner cmbOwnershipValueType txtBuildingLandNumber txtFloor txtStreetName txtStreetNumber txtPOBox chkAddDocAttestationCorrect " &
+        "txtPlace cmbCurrency cmbParent cmbFromAr txtPartnerShare txtShareValue").Split(" "c)
+    Private ReadOnly m_FootnoteBoxes() As String = "txtFPartnershipDurationInfinite cmbOwnershipAbs cmbOwnershipRes".Split(" "c)
+    Private ReadOnly m_OwnershipPageBoxes() As String = "txtLegalType txtAuthCapitalInfinite txtRegNo txtNationality txtOwningRatio".Split(" "c)
 
     Private Function Entry(ByVal name As String) As Control
         Return DirectCast(GetType(FrmNonIndividual).GetProperty(name, Reflection.BindingFlags.IgnoreCase Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Control)
@@ -148,27 +157,37 @@ Partial Class FrmNonIndividual
     ''' Places, on a scrolling page, the subscriber list (double-click one to show it) and the entries: those a
     ''' subscriber is added from on the left,
     ''' those the subscriber chosen is shown in and saved from on the right, each beside a label with its
-    ''' name; Add Subscriber, Save, Delete and Close in a bar above.
+    ''' name, and below them the ownership details the check of Save with Ownership and Update Authorised asks for;
+    ''' Add Subscriber, Save, Save with Ownership, Update Authorised, Delete and Close in a bar above.
     ''' </summary>
     Private Sub PlaceSubscriber()
         Dim page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}, bar As New Panel With {.Dock = DockStyle.Top, .Height = 40}
         Controls.Add(bar) : Controls.Add(page) : bar.BringToFront() : page.BringToFront()
         btnAddSubscriber.Text = "Add Subscriber" : cmdSave.Text = "Save" : btnDeleteSubscr.Text = "Delete" : btnClose.Text = "Close"
+        btnSave.Text = "Save with Ownership" : cmdUpdateAuth.Text = "Update Authorised"
         Dim x As Integer = 10
-        For Each b As Button In {btnAddSubscriber, cmdSave, btnDeleteSubscr, btnClose}
-            b.SetBounds(x, 8, 120, 26) : bar.Controls.Add(b) : x += 130
+        For Each b As Button In {btnAddSubscriber, cmdSave, btnSave, cmdUpdateAuth, btnDeleteSubscr, btnClose}
+            b.SetBounds(x, 8, 140, 26) : bar.Controls.Add(b) : x += 150
         Next
         ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : page.Controls.Add(ListView_Sub)
         ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one.
         For Each n As String In "Combo_PSC_PoModVot cmbPSC_Title cmbPSC_Country cmbPsc_Desintigs CmbTrans_Desigs_S cmbTrans_DesigTo_Sub cmbTrans_Desig_Three cmbTrans_Title_Three cmbTrans_Country_Three".Split(" "c)
             DirectCast(Entry(n), ComboBox).Items.Add("")
         Next
-        For Each names() As String In {m_AddBoxes, m_EditBoxes}
-            For i As Integer = 0 To names.Length - 1
-                Dim box As Control = Entry(names(i)), left As Integer = If(names Is m_AddBoxes, 10, 640) + (i \ 22) * 310, top As Integer = 130 + (i Mod 22) * 26
-                box.Name = names(i) : box.SetBounds(left + 155, top - 3, 150, 22)
-                page.Controls.Add(New Label With {.Text = names(i), .Bounds = New Rectangle(left, top, 150, 18)}) : page.Controls.Add(box)
-            Next
+        PlaceEntries(page, m_AddBoxes, 10, 130, 22) : PlaceEntries(page, m_EditBoxes, 640, 130, 22)
+        page.Controls.Add(New Label With {.Text = "Ownership details", .Bounds = New Rectangle(10, 712, 300, 18)})
+        PlaceEntries(page, m_OwnershipBoxes, 10, 740, 5)
+        tabFootnote.Text = "Footnote" : tabOwnership.Text = "Ownership"
+        DefaultData.TabPages.AddRange({tabFootnote, tabOwnership}) : DefaultData.SetBounds(10, 880, 620, 180) : page.Controls.Add(DefaultData)
+        PlaceEntries(tabFootnote, m_FootnoteBoxes, 5, 10, 5) : PlaceEntries(tabOwnership, m_OwnershipPageBoxes, 5, 10, 5)
+    End Sub
+
+    ' Each entry named beside a label with its name, in columns of so many rows from (left, top).
+    Private Sub PlaceEntries(ByVal parent As Control, ByVal names() As String, ByVal left As Integer, ByVal top As Integer, ByVal rows As Integer)
+        For i As Integer = 0 To names.Length - 1
+            Dim box As Control = Entry(names(i)), x As Integer = left + (i \ rows) * 310, y As Integer = top + (i Mod rows) * 26
+            box.Name = names(i) : box.SetBounds(x + 155, y - 3, 150, 22)
+            parent.Controls.Add(New Label With {.Text = names(i), .Bounds = New Rectangle(x, y, 150, 18)}) : parent.Controls.Add(box)
         Next
     End Sub
 End Class

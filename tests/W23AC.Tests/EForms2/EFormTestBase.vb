@@ -88,11 +88,13 @@ Namespace EForms2
             Return DirectCast(p.GetValue(form), T)
         End Function
 
-        ''' <summary>The control shows with a size, inside its container's client area, up to the form.</summary>
+        ''' <summary>The control shows with a size, inside its container's client area and under no sibling in front, up to the form.</summary>
         Protected Shared Sub AssertPlaced(ByVal c As Control)
             Assert.True(c.Visible AndAlso c.Width > 0 AndAlso c.Height > 0, c.Name)
             While c.Parent IsNot Nothing AndAlso Not TypeOf c Is Form
-                Assert.True(New Drawing.Rectangle(Drawing.Point.Empty, c.Parent.DisplayRectangle.Size).Contains(c.Bounds), c.Name)
+                Assert.True(New Drawing.Rectangle(Drawing.Point.Empty, c.Parent.DisplayRectangle.Size).Contains(c.Bounds) OrElse c.Parent.DisplayRectangle.Contains(c.Bounds), c.Name & " " & c.Bounds.ToString() & " lies outside " & c.Parent.DisplayRectangle.ToString())
+                Dim p = c.Parent, k = c
+                Assert.False(p.Controls.Cast(Of Control)().Any(Function(s) s.Visible AndAlso p.Controls.GetChildIndex(s) < p.Controls.GetChildIndex(k) AndAlso s.Bounds.Contains(k.Bounds)), c.Name & " is covered")
                 c = c.Parent
             End While
         End Sub

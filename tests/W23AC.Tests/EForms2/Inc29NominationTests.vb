@@ -13,6 +13,11 @@ Namespace EForms2
             Open(f)
             ' Every text box the screen shows is one the save and the load read.
             Assert.Equal(30, Boxes(f).Count())
+            ' Each control the save writes, and Save, is where a user reaches it.
+            For Each name In ("RadioButton1 RadioButton2 RadioButton3 DateTimePicker1 DateTimePicker2 WebCombo1 WebCombo2 WebCombo3 WebCombo4 WebCombo5 " &
+                    "WebCombo6 WebCombo7 comboKodePosKantorPusat CheckBox1 ControlIsian1 ControlIsian2 buttonSimpan").Split(" "c).Concat(Boxes(f).Select(Function(t) t.Name))
+                AssertPlaced(Member(Of Control)(f, name))
+            Next
             For Each t In Boxes(f)
                 t.Text = "v" & t.Name
             Next

@@ -133,8 +133,10 @@ Namespace EForms2
             Assert.Equal("Beta Ltd|Asha|500", String.Join("|", Rows("SELECT bodycorporate, PromiterFirstName, EquitySubShare FROM Tbl_Subscriber").Rows(0).ItemArray))
             f.Close()
 
-            ' Reopened, the subscriber chosen in the list is shown; a change saved updates it.
-            Dim g As New FrmNonIndividual
+            ' Reopened in a main window the size of a 1280x1024 screen, the subscriber chosen in the list is shown; a change saved updates it.
+            Dim main As New Form With {.IsMdiContainer = True, .Size = New Drawing.Size(1280, 1024)}
+            m_UnderTest.Add(main) : main.Show()
+            Dim g As New FrmNonIndividual With {.MdiParent = main}
             g.Sendoption()
             Open(g)
             Dim list = Member(Of ListView)(g, "ListView_Sub")
@@ -152,6 +154,44 @@ Namespace EForms2
             Member(Of Button)(g, "btnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Please select the phone type."))
+            ' The boxes its check asks for are on the screen: filled in, the check passes and the subscriber chosen is saved.
+            list.Items(0).Selected = True
+            DoubleClick(list)
+            For Each entry In ("cmbPhoneType=Mobile txtAreaCode=022 txtLocalNo=2345 txtExt=12 txtFromTime=9:00 txtOwner=Asha cmbOwnershipValueType=Equity " &
+                    "txtBuildingLandNumber=7 txtFloor=2 txtStreetName=Hill txtStreetNumber=1 txtCity=Pune txtPOBox=411 txtPlace=Pune cmbCurrency=INR " &
+                    "cmbParent=Relative cmbFromAr=Phone txtShareValue=100 txtFPartnershipDurationInfinite=5 cmbOwnershipAbs=Relative " &
+                    "cmbOwnershipRes=Equity txtLegalType=LLP txtAuthCapitalInfinite=1000 txtRegNo=R1 txtNationality=Indian txtOwningRatio=50").Split(" "c)
+                Dim box = Member(Of Control)(g, entry.Split("="c)(0))
+                If TypeOf box.Parent Is TabPage Then Member(Of TabControl)(g, "DefaultData").SelectedTab = DirectCast(box.Parent, TabPage)
+                AssertPlaced(box)
+                box.Text = entry.Split("="c)(1)
+            Next
+            AssertPlaced(Member(Of CheckBox)(g, "chkAddDocAttestationCorrect"))
+            Member(Of CheckBox)(g, "chkAddDocAttestationCorrect").Checked = True
+            AssertPlaced(Member(Of ComboBox)(g, "cmbCountry"))
+            Member(Of ComboBox)(g, "cmbCountry").Text = "India"
+            Field(Of TextBox)(g, "txtFirstName").Text = "Nila"
+            AssertPlaced(Member(Of Button)(g, "btnSave"))
+            Member(Of Button)(g, "btnSave").PerformClick()
+            Pump()
+            Assert.Equal(2, m_Closed.Where(Function(m) m.EndsWith(": Subscriber details saved.")).Count())
+            Assert.Equal("Nila", CStr(Rows("SELECT PromiterFirstName FROM Tbl_Subscriber").Rows.Cast(Of DataRow).Single()(0)))
+            ' With none chosen, Update Authorised adds the subscriber entered.
+            Field(Of TextBox)(g, "TxtBodyCorporateName").Text = "Gamma LLP"
+            Field(Of TextBox)(g, "txtCity").Text = "Pune"
+            Member(Of ComboBox)(g, "cmbCountry").Text = "India"
+            AssertPlaced(Member(Of Button)(g, "cmdUpdateAuth"))
+            Member(Of Button)(g, "cmdUpdateAuth").PerformClick()
+            Pump()
+            Assert.Equal("Beta Ltd|Gamma LLP", String.Join("|", Rows("SELECT bodycorporate FROM Tbl_Subscriber ORDER BY bodycorporate").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+            g.Close()
+            Dim h As New FrmNonIndividual
+            h.Sendoption()
+            Open(h)
+            list = Member(Of ListView)(h, "ListView_Sub")
+            list.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Beta Ltd").Selected = True
+            DoubleClick(list)
+            Assert.Equal("Nila", Field(Of TextBox)(h, "txtFirstName").Text)
         End Sub
 
         Private Shared Sub DoubleClick(ByVal c As Control)
