@@ -170,9 +170,11 @@ Partial Class FrmNonIndividual
             b.SetBounds(x, 8, 140, 26) : bar.Controls.Add(b) : x += 150
         Next
         ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : page.Controls.Add(ListView_Sub)
-        ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one.
+        ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one,
+        ' chosen now, so that ClearAllfields choosing it raises no change (cmbPSC_Country's would load the subscriber again
+        ' inside the load that cleared, and the first load's wait window would stay open).
         For Each n As String In "Combo_PSC_PoModVot cmbPSC_Title cmbPSC_Country cmbPsc_Desintigs CmbTrans_Desigs_S cmbTrans_DesigTo_Sub cmbTrans_Desig_Three cmbTrans_Title_Three cmbTrans_Country_Three".Split(" "c)
-            DirectCast(Entry(n), ComboBox).Items.Add("")
+            DirectCast(Entry(n), ComboBox).Items.Add("") : DirectCast(Entry(n), ComboBox).SelectedIndex = 0
         Next
         PlaceEntries(page, m_AddBoxes, 10, 130, 22) : PlaceEntries(page, m_EditBoxes, 640, 130, 22)
         page.Controls.Add(New Label With {.Text = "Ownership details", .Bounds = New Rectangle(10, 712, 300, 18)})

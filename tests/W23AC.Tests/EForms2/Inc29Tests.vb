@@ -143,6 +143,7 @@ Namespace EForms2
             Assert.Equal("Beta Ltd", list.Items(0).Text)
             list.Items(0).Selected = True
             DoubleClick(list)
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)())
             Assert.Equal("Beta Ltd|Asha|500|1 Hill Road|2 Lake View|3", String.Join("|", {"txtBodyCorporate", "txtFirstName", "txtEquitySubShare", "txtRegistAddLine1", "txtAuthPrsnLine1"}.Select(Function(n) Field(Of Control)(g, n).Text)) & "|" & CStr(Rows("SELECT StateId FROM Tbl_Address WHERE Line1 = '1 Hill Road'").Rows(0)(0)))
             Field(Of TextBox)(g, "txtFirstName").Text = "Usha"
             Field(Of TextBox)(g, "txtAuthPrsnLine1").Text = "9 Lake View"
