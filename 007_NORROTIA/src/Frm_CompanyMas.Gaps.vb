@@ -67,7 +67,9 @@ Partial Class Frm_CompanyMas
         frm = fn
         SaveRecord()
     End Sub
+    ' The state list of the country chosen first in the list.
     Private Sub FillState(ByVal p1 As Object)
+        _dv.FillStateList(p1)
     End Sub
     Private Sub Fpr()
     End Sub
@@ -88,7 +90,18 @@ Partial Class Frm_CompanyMas
     Private Function GetROCNAME(ByVal p1 As Object) As Object
         Return Nothing
     End Function
-    Private IntPool As Object
+    ' The hidden-value pools the handlers read: they answer as A.j.re and A.k.sj do.
+    Private NotInheritable Class IntValuePool
+        Public Function GetValue(ByVal n As Integer) As Integer
+            Return A.j.re(n)
+        End Function
+    End Class
+    Private NotInheritable Class StringValuePool
+        Public Function GetValue(ByVal n As Integer) As String
+            Return A.k.sj(n)
+        End Function
+    End Class
+    Private ReadOnly IntPool As New IntValuePool
     Private M_AppName As Object
     Private M_CompanyId As Integer
     Friend NotInheritable Class MessageConstants
@@ -103,7 +116,7 @@ Partial Class Frm_CompanyMas
     Private PubApplicationTitle As Object
     Private Sub ShowRadComboValue(ByVal p1 As Object, ByVal p2 As Object)
     End Sub
-    Private StringPool As Object
+    Private ReadOnly StringPool As New StringValuePool
     Friend NotInheritable Class Tb_Roc
         Public Const Roc_Name As String = "Roc_Name"
     End Class
@@ -115,11 +128,13 @@ Partial Class Frm_CompanyMas
         Public Shared FILTER_END As Object
         Public Shared EDIT_TEXT As Object
     End Class
-    ''' <summary>A new company needs its name, display name, user name and password; the first one
-    ''' missing gets the focus and Save stops there.</summary>
+    ''' <summary>A company needs its name, display name, user name and password, in the new-company
+    ''' boxes or in those of the company opened for update; the first one missing gets the focus and
+    ''' Save stops there.</summary>
     Private Function Validate_Data() As Object
-        For Each c As Control In New Control() {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password}
-            If bEditFlag = False AndAlso c.Text.Trim.Length = 0 Then
+        Dim needed As Control() = If(bEditFlag, New Control() {txt_CompanyNameB, txt_CompanyNameD, txt_logname, txt_Password}, New Control() {NewCompanyControl1_companyname, NewCompanyControl1_DisplayName, WebText_Username, WebText_Password})
+        For Each c As Control In needed
+            If c.Text.Trim.Length = 0 Then
                 MessageBox.Show(c.Name & " ?", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 c.Focus()
                 Return False
@@ -132,18 +147,30 @@ Partial Class Frm_CompanyMas
     Private ReadOnly _Ent As New CompanyEntity()
     Private ReadOnly _Frm_Ent As New CompanyFormLists()
     Private ReadOnly _dv As New CompanyFormLists()
-    Private c_right As Object
+    ''' <summary>The rights of the user logged in over the screen's sections. No table or screen keeps
+    ''' rights per section, so the user sees each one.</summary>
+    Private NotInheritable Class SectionRights
+        Public Function Can_View(ByVal rightId As Integer) As Boolean
+            Return True
+        End Function
+    End Class
+    Private ReadOnly c_right As New SectionRights
     Private clscontrol As Object
     Private cmbPartnerState As New WebControl.WebCombo
-    ' Fills the update fields and the row ids SaveRecord writes back from the company's stored
-    ' list entry (comaster) and login (Login) in dt_companycommon.
+    ' Fills every update field and the row ids SaveRecord writes back from the company's stored
+    ' list entry (comaster), login (Login), details (CompanyMaster) and office addresses, each from
+    ' the column SaveRecord writes it to.
     Private Sub fillcontrols1()
         If dt_companycommon Is Nothing Then Exit Sub
+        ' The offices' country lists, which a stored country is chosen from.
+        _dv.FillCountryList(cmb_regofcntry)
+        _dv.FillCountryList(cmb_corpocntry)
         Dim co As DataTable = dt_companycommon.Tables("comaster")
         If co IsNot Nothing AndAlso co.Rows.Count > 0 Then
             id1 = CInt(co.Rows(0)("id"))
             txt_CompanyNameB.Text = CDA(co.Rows(0)("CompanyName")).ToString
             txt_CompanyNameD.Text = CDA(co.Rows(0)("DisplayName")).ToString
+            FindSelectItem(CDA(co.Rows(0)("FlagN1")).ToString, cmb_companyname)
         End If
         ' A user name and password are kept as stored.
         txt_logname.StringFormat = Brasatia.Web.WebUtil23AC.WebString.StringCase.Normal
@@ -157,18 +184,64 @@ Partial Class Frm_CompanyMas
         ' The details row of the company (its Id follows the company's) and its office addresses.
         Dim cm As DataTable = dt_companycommon.Tables("CompanyMaster")
         If cm Is Nothing Then Exit Sub
+        Dim sameAsAbove As Boolean
         For Each r As DataRow In cm.Select("Id = " & M_CompanyId)
             id4 = CInt(r("Id"))
             TextBox4.Text = CDA(r("CompanyCIN")).ToString
+            TextBox6.Text = CDA(r("CompanyGLN")).ToString
+            FindSelectItem(CDA(r("FlagN1")).ToString, cmb_Status)
+            FindSelectItem(CDA(r("TypeOfcomppany")).ToString, cmb_TypeOfcomp)
+            FindSelectItem(CDA(r("Statepurofcomp")).ToString, Cmb_corp_tpr_addr_sta)
+            FindSelectItem(CDA(r("Subcatofcomp")).ToString, cmb_companysubcat)
+            FindSelectItem(CDA(r("FlagC9")).ToString, Cmb_corp_tpr_addr_sta0)
+            ' The verification date is kept as DateToNumber's number, 0 for none.
+            dtp_VerificationDclrs.Checked = Val(CDA(r("FlagN15"), 0)) > 0
+            If dtp_VerificationDclrs.Checked Then dtp_VerificationDclrs.Value = WebControlCS.UtilHelper.NumberToDate(Val(r("FlagN15")))
+            rdb_VPrivatey.Checked = Val(CDA(r("FlagN12"), 0)) = 1
+            rdb_vpubliclc.Checked = Val(CDA(r("FlagN12"), 0)) = 2
+            rdb_verifiedyes.Checked = Val(CDA(r("FlagN9"), 0)) = 1
+            Rdb_verifiedno.Checked = Val(CDA(r("FlagN9"), 0)) = 2
+            txt_verifiedby.Text = CDA(r("FlagC1")).ToString
+            txt_authcpital = Val(CDA(r("Auth_capital"), 0))
+            txt_numofmmbers = CInt(Val(CDA(r("NoOfMembr"), 0)))
+            TypeOfcomp = If(CDA(r("TypeOfComp")).ToString = "0", "None", "")
+            txt_regcity.Text = CDA(r("FlagC7")).ToString
+            Cmb_Reg_Office_Issuing_Office.Text = CDA(r("FlagC3")).ToString
+            Txt_ROAOnline.Text = CDA(r("FlagC4")).ToString
+            Cmb_PanNo.Text = CDA(r("FlagC8")).ToString
+            chk_aadhar.Checked = Val(CDA(r("FlagN2"), 0)) = 1
+            txt_aadharnum.Text = CDA(r("FlagC2")).ToString
+            sameAsAbove = Val(CDA(r("FlagN3"), 0)) = 1
+            rdb_VerifiedYes1.Checked = Val(CDA(r("FlagN4"), 0)) = 1
+            rdb_IdentityV.Checked = Val(CDA(r("FlagN5"), 0)) = 1
+            txt_numofsub.Text = CDA(r("SubsdiaryTotNo")).ToString
         Next
         For Each r As DataRow In dt_companycommon.Tables("viewRegOffAdd").Select("CompanyMasterId = " & id4)
             id3 = CInt(r("Id"))
-            txt_regadd1.Text = CDA(r("Line1")).ToString
+            FillAddress(r, txt_regadd1, txt_regadd2, Txt_reg_city, txt_regpin, txt_regemailid, cmb_regofcntry, cmb_regofstate, Cmb_corp_tpr_addr_Dis)
+            ' The registered address row holds both offices' contacts.
+            Cmb_regoffcontact.Text = CDA(r("Phone")).ToString
+            Cmb_corpoffcontact.Text = CDA(r("FlagC2")).ToString
         Next
         For Each r As DataRow In dt_companycommon.Tables("viewCorpOffAdd").Select("CompanyMasterId = " & id4)
             id5 = CInt(r("Id"))
-            Txt_corp_tpr_add1.Text = CDA(r("Line1")).ToString
+            FillAddress(r, Txt_corp_tpr_add1, Txt_corp_tpr_add2, txt_corpcity, txt_corppin, txt_corpemailid, cmb_corpocntry, cmb_corpostate, Cmb_corp_tpr_addr_Dis1)
         Next
+        ' Ticked last: it copies the registered address, now filled, into the corporate one.
+        rdb_vsameasabv.Checked = sameAsAbove
+    End Sub
+
+    ''' <summary>An office address row into its boxes: the country chosen first (which lists its
+    ''' states), then the state by its id, or as typed when stored by name, and the district.</summary>
+    Private Sub FillAddress(ByVal r As DataRow, ByVal line1 As Control, ByVal line2 As Control, ByVal city As Control, ByVal pin As Control, ByVal email As Control, ByVal country As WebControl.WebCombo, ByVal state As WebControl.WebCombo, ByVal district As WebControl.WebCombo)
+        line1.Text = CDA(r("Line1")).ToString
+        line2.Text = CDA(r("Line2")).ToString
+        city.Text = CDA(r("City")).ToString
+        pin.Text = CDA(r("Pin")).ToString
+        email.Text = CDA(r("email")).ToString
+        FindSelectItem(CDA(r("CountryID")).ToString, country)
+        If Val(CDA(r("StateId"), 0)) > 0 Then FindSelectItem(CDA(r("StateId")).ToString, state) Else state.Text = CDA(r("StateDetail")).ToString
+        district.Text = CDA(r("District")).ToString
     End Sub
     Private lng_code As Object
     Private msg_title_validation As Object

@@ -23,25 +23,70 @@ Namespace CompanyPeople
             Assert.False(frm.Visible)
         End Sub
 
+        ' The update screen as the dashboard's Company button opens it.
+        Private Function OpenForUpdate(ByVal main As MdiMain) As Frm_CompanyMas
+            Member(Of ToolStripMenuItem)(Member(Of uc_MdiMain)(main, "MainWindoProgress"), "btn_Company").PerformClick()
+            Dim frm = main.MdiChildren.OfType(Of Frm_CompanyMas)().Last()
+            UnderTest.Add(frm)
+            ' Its lists load after it shows.
+            Do
+                Application.DoEvents()
+            Loop While Member(Of System.ComponentModel.BackgroundWorker)(frm, "BackgroundWorker1").IsBusy
+            Return frm
+        End Function
+
         <Fact>
         Public Sub CompanyOpenedForUpdateShowsItsValuesAndSaveUpdatesIt()
-            For Each name As String In {"Acme Industries Private Limited", ""}
-                Dim frm As New Frm_CompanyMas
-                frm.SendOption(1, False)
-                Open(frm)
-                If name = "" Then
-                    Assert.Equal("Acme Industries Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
-                    Assert.Equal("admin|secret", Field(Of Control)(frm, "txt_logname").Text & "|" & Field(Of Control)(frm, "txt_Password").Text)
-                    Assert.Equal("U12345MH2020PTC123456", Field(Of Control)(frm, "TextBox4").Text)
-                Else
-                    Assert.Equal("Acme Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
-                    Field(Of Control)(frm, "txt_CompanyNameB").Text = name
-                    Field(Of Control)(frm, "TextBox4").Text = "U12345MH2020PTC123456"
-                    Field(Of Button)(frm, "Button_Save").PerformClick()
-                End If
-                frm.Close()
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            Dim typed As New Dictionary(Of String, String) From {
+                {"txt_CompanyNameB", "Acme Industries Private Limited"}, {"TextBox4", "U12345MH2020PTC123456"}, {"txt_regadd2", "Baner Road"},
+                {"Txt_reg_city", "Pune"}, {"txt_regpin", "411001"}, {"txt_regemailid", "info@acme.in"}, {"Cmb_regoffcontact", "02025550000"},
+                {"Txt_corp_tpr_add2", "Nariman Point"}, {"txt_corpcity", "Mumbai"}, {"txt_corppin", "400021"}, {"txt_verifiedby", "R Sharma"},
+                {"txt_aadharnum", "123412341234"}, {"txt_numofsub", "2"}, {"txt_regcity", "Pune ROC"}}
+            Dim frm = OpenForUpdate(main)
+            Assert.Equal("Acme Private Limited", Field(Of Control)(frm, "txt_CompanyNameB").Text)
+            For Each kv In typed
+                AssertPlaced(Field(Of Control)(frm, kv.Key))
+                Field(Of Control)(frm, kv.Key).Text = kv.Value
             Next
-            Assert.Equal(1, Query("select * from comaster").Rows.Count)
+            ' As the boxes hold what was typed (their case rules applied).
+            Dim saved = typed.ToDictionary(Function(kv) kv.Key, Function(kv) Field(Of Control)(frm, kv.Key).Text)
+            Field(Of CheckBox)(frm, "chk_aadhar").Checked = True
+            Field(Of RadioButton)(frm, "rdb_vpubliclc").Checked = True
+            Field(Of ComboBox)(frm, "cmb_regofcntry").SelectedIndex = 0
+            Field(Of ComboBox)(frm, "cmb_regofstate").Text = "MAHARASHTRA"
+            Field(Of Button)(frm, "Button_Save").PerformClick()
+            frm.Close()
+            For round As Integer = 1 To 2
+                ' Reopened, every value saved is back in its box; a second Save keeps them stored.
+                frm = OpenForUpdate(main)
+                For Each kv In saved
+                    Assert.Equal(kv.Key & "=" & kv.Value, kv.Key & "=" & Field(Of Control)(frm, kv.Key).Text)
+                Next
+                Assert.True(Field(Of CheckBox)(frm, "chk_aadhar").Checked AndAlso Field(Of RadioButton)(frm, "rdb_vpubliclc").Checked)
+                Assert.Equal("India|MAHARASHTRA", Field(Of Control)(frm, "cmb_regofcntry").Text & "|" & Field(Of Control)(frm, "cmb_regofstate").Text)
+                Field(Of Button)(frm, "Button_Save").PerformClick()
+                If round = 1 Then frm.Close()
+            Next
+            Assert.Equal("Pune|411001|Baner Road|MAHARASHTRA", String.Join("|", Query("select a.City, a.Pin, a.Line2, a.StateDetail from tblAddress a inner join tblCompanyRegOffAdd r on r.AddressID = a.Id").Rows(0).ItemArray))
+            Assert.Equal("R Sharma|2|123412341234", String.Join("|", Query("select FlagC1, SubsdiaryTotNo, FlagC2 from tblCompanyMaster").Rows(0).ItemArray))
+            ' A blank company name is refused and nothing is stored.
+            Field(Of Control)(frm, "txt_CompanyNameB").Text = ""
+            Field(Of Button)(frm, "Button_Save").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.Contains("txt_CompanyNameB ?"))
+            Assert.Equal({"Acme Industries Private Limited"}, Query("select CompanyName from comaster").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+            ' Listed, Unlisted and the organisation name show their sections to the user logged in.
+            Field(Of RadioButton)(frm, "rb_Listed").Checked = True
+            Field(Of RadioButton)(frm, "rb_Unlisted").Checked = True
+            Field(Of CheckBox)(frm, "chk_Auth_nameoftheorg").Checked = True
+            For Each section In {"tsTabMonth_Mc_CDDA", "tsTblDate_Mc_CDDA", "tblAuditDetails", "tsTabMonth_Mc_Bank"}
+                Assert.True(Field(Of Control)(frm, section).Visible, section)
+            Next
+            gg_MdiMain = Nothing
         End Sub
 
         <Fact>
