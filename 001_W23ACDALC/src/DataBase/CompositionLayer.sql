@@ -5529,12 +5529,15 @@ CREATE VIEW [Form23ACDetail] AS SELECT [CIN] AS [Cc_Glcm], [S_SName] AS [Descr],
 -- The DPT-3 XML layout that cls_GenerateXML_FormDPT3 walks in table order (read as XMLStructureMas_DPT3):
 -- Children 0 opens the element ElementName, 1 closes it, 2 writes it with DataType 1: the value saved on the
 -- screen under the item's key SchemeName in From_DPT3 (MasterNamespace), shown by WidthPattern (1 number,
--- 3 text, 5 date). One element for each item the screen places, named by its key.
+-- 3 text, 5 date). One element for each item the screen places, named by its key, but DPT_60: the writer
+-- reads a whole number saved in FlagC1 for DPT_01 and DPT_40 alone.
 INSERT INTO [MasterDetail_DPT3] ([ElementName], [Children]) VALUES ('FormDPT3', '0');
 INSERT INTO [MasterDetail_DPT3] ([ElementName], [Children], [DataType], [MasterNamespace], [SchemeName], [WidthPattern], [SrNo])
   WITH c(Seq, Kind) AS (VALUES (1, 1), (2, 5), (3, 5), (5, 3), (6, 3), (7, 3), (8, 3), (9, 3), (10, 3), (11, 3), (12, 3), (13, 3),
     (14, 3), (15, 3), (16, 3), (17, 3), (18, 3), (19, 3), (20, 3), (21, 3), (22, 3), (23, 3), (24, 3), (25, 3), (26, 3), (27, 3),
-    (28, 3), (29, 3), (30, 3), (33, 5), (34, 3), (35, 3), (36, 3), (37, 5), (38, 5), (39, 3), (40, 1), (41, 3), (44, 3))
+    (28, 3), (29, 3), (30, 3), (33, 5), (34, 3), (35, 3), (36, 3), (37, 5), (38, 5), (39, 3), (40, 1), (41, 3), (44, 3),
+    (46, 5), (47, 5), (48, 5), (49, 3), (50, 3), (51, 3), (52, 3), (53, 3), (54, 3), (55, 3), (56, 3), (57, 3), (58, 3), (59, 5),
+    (61, 3), (62, 5))
   SELECT printf('DPT_%02d', Seq), '2', '1', 'From_DPT3', printf('DPT_%02d', Seq), Kind, Seq FROM c ORDER BY Seq;
 INSERT INTO [MasterDetail_DPT3] ([ElementName], [Children]) VALUES ('FormDPT3', '1');
 -- Form 23 (MGT-14): GetData_FormMGT14_Gen first runs the saved query Form23 (the filings).

@@ -84,6 +84,7 @@ Namespace EForms2
             Assert.Contains("<DPT_20>Bank of Baroda</DPT_20>", written)
             Assert.Contains("<DPT_05>1000</DPT_05>", written)
             Assert.Contains("<DPT_01>7</DPT_01>", written)
+            Assert.Contains("<DPT_49>103</DPT_49>", written)
             File.Delete(xml)
             gg_MdiMain = Nothing
         End Sub
