@@ -54,8 +54,9 @@ Public Module FormHelpers
     ''' <summary>
     ''' A screen that writes its dates day first and reads them back with CDate (SH-3, SH-6) runs
     ''' under en-GB from its Load on and whenever it is the active screen of its MDI window; a screen
-    ''' opening, and any other screen or none being active, runs under the program's own culture,
-    ''' however many such screens are open and in whatever order they close.
+    ''' opening, any other screen or none being active, and a launcher of the main menu with the
+    ''' window it opens beside the screens, run under the program's own culture, however many such
+    ''' screens are open and in whatever order they close.
     ''' </summary>
     Public Sub RunDayFirst(ByVal frm As Form)
         If m_ProgramCulture Is Nothing Then m_ProgramCulture = Threading.Thread.CurrentThread.CurrentCulture
@@ -66,18 +67,60 @@ Public Module FormHelpers
                                  End Sub
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         If frm.MdiParent Is Nothing OrElse frm.MdiParent Is m_WatchedMdi Then Return
-        ' Mono tells a switch of screens by the Activated of the one now active (Ctrl+F6, a click) or by
-        ' the MDI area losing one (a close); a screen being added opens under the program's culture.
+        ' Mono tells a switch of screens by the Activated of the one now active (a click), by the Deactivate
+        ' of the one left (Ctrl+F6) or by the MDI area losing one (a close); a screen being added opens
+        ' under the program's culture.
         m_WatchedMdi = frm.MdiParent
         For Each child As Form In m_WatchedMdi.MdiChildren
             AddHandler child.Activated, AddressOf FollowActiveScreen
+            AddHandler child.Deactivate, AddressOf FollowScreenLeft
         Next
         Dim client As MdiClient = m_WatchedMdi.Controls.OfType(Of MdiClient)().First()
         AddHandler client.ControlRemoved, AddressOf FollowActiveScreen
         AddHandler client.ControlAdded, Sub(s, e)
                                             Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
                                             AddHandler DirectCast(e.Control, Form).Activated, AddressOf FollowActiveScreen
+                                            AddHandler DirectCast(e.Control, Form).Deactivate, AddressOf FollowScreenLeft
                                         End Sub
+        ' A launcher of the main menu runs, and builds what it opens, under the program's culture; the
+        ' active screen's culture holds again once it has run, or once the window it opened beside the
+        ' screens (a chooser) closes.
+        For Each item As ToolStripMenuItem In MenuItems(m_WatchedMdi.MainMenuStrip.Items)
+            AddHandler item.DropDownItemClicked, Sub(s, e)
+                                                     m_OpenBeforeLaunch = Application.OpenForms.Cast(Of Form)().ToList()
+                                                     Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+                                                 End Sub
+            AddHandler item.Click, AddressOf FollowAfterLaunch
+        Next
+    End Sub
+
+    Private Iterator Function MenuItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripMenuItem)
+        For Each item As ToolStripMenuItem In items.OfType(Of ToolStripMenuItem)()
+            Yield item
+            For Each inner As ToolStripMenuItem In MenuItems(item.DropDownItems)
+                Yield inner
+            Next
+        Next
+    End Function
+
+    ' Ctrl+F6 raises only the Deactivate of the screen left, the other being the active one already; a
+    ' screen being added deactivates the one before while that is still the active one.
+    Private Sub FollowScreenLeft(ByVal sender As Object, ByVal e As EventArgs)
+        If m_WatchedMdi.ActiveMdiChild IsNot sender Then FollowActiveScreen(sender, e)
+    End Sub
+
+    ' The windows open when a launcher of the main menu was chosen.
+    Private m_OpenBeforeLaunch As New List(Of Form)
+
+    ' Runs after the launcher's own Click handler, which was joined first.
+    Private Sub FollowAfterLaunch(ByVal sender As Object, ByVal e As EventArgs)
+        Dim opened As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.TopLevel AndAlso Not m_OpenBeforeLaunch.Contains(f))
+        If opened Is Nothing Then
+            FollowActiveScreen(sender, e)
+        Else
+            ' Followed once the window has closed and a screen it opens in its place is shown.
+            AddHandler opened.FormClosed, Sub() If m_WatchedMdi.IsHandleCreated Then m_WatchedMdi.BeginInvoke(New EventHandler(AddressOf FollowActiveScreen), sender, e)
+        End If
     End Sub
 
     Private Sub FollowActiveScreen(ByVal sender As Object, ByVal e As EventArgs)

@@ -307,8 +307,27 @@ Namespace Registers
             Member(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Assert.Equal({"Group A|20260807", "Group B|20260807"}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Issue_Date"))))
+            ' A director master opened from its launcher, then SH-3 made the active screen again by Ctrl+F6 as
+            ' Mono handles it (only the director master's Deactivate is raised): SH-3 shows and reads its dates day
+            ' first again, the one typed and those it listed.
+            Dim director = Launch(Of Frm_DirectorMas)("DirectorsInforamtionMenuItem")
+            GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(director, {New Windows.Forms.Message(), Keys.Control Or Keys.F6})
+            Pump()
+            Assert.Same(frm, gg_MdiMain.ActiveMdiChild)
+            Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), grid.Rows(grid.NewRowIndex).Cells(7).FormattedValue)
+            TypeIn(grid, 0, 7, New Date(2026, 10, 16).ToString("d"))
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({20261016L, 20260807L}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Issue_Date"))))
+            ' A chooser that a launcher opens while SH-3 is active (SH-6's format choice) runs under the program's culture.
+            Dim chooserCulture As String = Nothing
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                 chooserCulture = Globalization.CultureInfo.CurrentCulture.Name
+                                                 f.Close()
+                                             End Sub
             ' SH-6 opened beside it and SH-3 closed first: SH-6 still reads its dates day first, as it writes them.
             Dim sh6 = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
+            Assert.Equal(start.Name, chooserCulture)
             frm.Activate()
             Field(Of Button)(frm, "btn_Close").PerformClick()
             Pump()
