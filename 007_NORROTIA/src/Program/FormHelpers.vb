@@ -118,8 +118,17 @@ Public Module FormHelpers
         If opened Is Nothing Then
             FollowActiveScreen(sender, e)
         Else
-            ' Followed once the window has closed and a screen it opens in its place is shown.
-            AddHandler opened.FormClosed, Sub() If m_WatchedMdi.IsHandleCreated Then m_WatchedMdi.BeginInvoke(New EventHandler(AddressOf FollowActiveScreen), sender, e)
+            ' Followed once the window has closed and a screen it opens in its place is shown: on a timer's
+            ' tick, as Mono gives the thread its culture back after a BeginInvoke; the screens, painted
+            ' again as the window left them, are painted once more under the culture followed.
+            AddHandler opened.FormClosed, Sub()
+                                              Dim later As New System.Windows.Forms.Timer With {.Interval = 1, .Enabled = True}
+                                              AddHandler later.Tick, Sub()
+                                                                         later.Dispose()
+                                                                         FollowActiveScreen(sender, e)
+                                                                         Array.ForEach(m_WatchedMdi.MdiChildren, Sub(c) c.Invalidate(True))
+                                                                     End Sub
+                                          End Sub
         End If
     End Sub
 

@@ -319,6 +319,17 @@ Namespace Registers
             Member(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Assert.Equal({20261016L, 20260807L}, Rows("SELECT * FROM Tbl_SHReg3 ORDER BY Id").Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Issue_Date"))))
+            ' A window that a launcher opens beside the screens (E-Forms > Filing Dtls) runs under the program's
+            ' culture; once it is closed, SH-3 shows its dates day first again.
+            Member(Of ToolStripMenuItem)(gg_MdiMain, "__n2d88972e9536ba54deed37db").PerformClick()
+            Pump()
+            Assert.Equal(start.Name, Globalization.CultureInfo.CurrentCulture.Name)
+            Application.OpenForms.OfType(Of frmWrdAutomation)().Single().Close()
+            For i = 1 To 3
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Assert.Equal(Date.Today.ToString("dd/MM/yyyy"), grid.Rows(grid.NewRowIndex).Cells(7).FormattedValue)
             ' A chooser that a launcher opens while SH-3 is active (SH-6's format choice) runs under the program's culture.
             Dim chooserCulture As String = Nothing
             Answers(GetType(SelectFormat)) = Sub(f)
