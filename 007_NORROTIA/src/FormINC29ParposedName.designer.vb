@@ -772,7 +772,7 @@ Partial Class FormINC29ParposedName
         Me.GroupBox10.Controls.Add(Me.rub_yesY)
         Me.GroupBox10.Font = New System.Drawing.Font("Arial", 8.2!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox10.ForeColor = System.Drawing.Color.Black
-        Me.GroupBox10.Location = New System.Drawing.Point(110, 194)
+        Me.GroupBox10.Location = New System.Drawing.Point(820, 194)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(184, 34)
         Me.GroupBox10.TabIndex = 271
@@ -804,7 +804,7 @@ Partial Class FormINC29ParposedName
         '
         Me.lbl_yesw.AutoSize = True
         Me.lbl_yesw.Font = New System.Drawing.Font("Arial Black", 8.17!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_yesw.Location = New System.Drawing.Point(259, 129)
+        Me.lbl_yesw.Location = New System.Drawing.Point(690, 204)
         Me.lbl_yesw.Name = "lbl_yesw"
         Me.lbl_yesw.Size = New System.Drawing.Size(126, 14)
         Me.lbl_yesw.TabIndex = 287

@@ -41,6 +41,8 @@ Namespace EForms2
             For Each n In {"rub_parmotorN", "rub_IncN", "rub_apporbalNo", "rub_basedY"}
                 Field(Of RadioButton)(f, n).Checked = True
             Next
+            ' The "Name Include LLP" pair that the save writes, where a user sees it.
+            AssertPlaced(Field(Of RadioButton)(f, "rub_yesN")) : AssertPlaced(Field(Of Label)(f, "lbl_yesw"))
             ' The boxes the check asks for and the save writes, typed where a user sees them.
             Dim entries = {"Txt_prposed=Acme Widgets", "Txt_signifince=Widgets made here", "Txt_staterr=Acme Yantra", "Txt_Spacify=Acme Tools", "Txt_Finish=Sister firm"}
             For Each entry In entries
