@@ -125,6 +125,7 @@ Public Class frm_ImportExitCase
             ' Column 0 is the checkbox, column 1 the visible DETAIL HEADING, and column 2 the
             ' hidden ELEMENT NAME.
             gdv_Import.Rows(i).Cells(1).Value = TryCast(m_Array(i), String)
+            gdv_Import.Rows(i).Cells(2).Value = TryCast(m_Array(i), String)
 
             bllFinparam = New W23ACBLL.FinancialParameter_BLL
             ds_PR16a = bllFinparam.GetData(formtype, GblFcYear, Chakra_year_Id)
