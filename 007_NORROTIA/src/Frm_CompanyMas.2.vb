@@ -41,11 +41,10 @@ Partial Public Class Frm_CompanyMas
         Call FillGroupMaster(cmbGroup)
         _Self = False
         _SelfPartner = False
-        ' The update mode edits the company worked on: its stored values fill the form.
+        ' The update mode edits the company worked on: its stored values fill the form as it loads (ArrangeFields).
         bEditFlag = (FormOpentype = MiV.Var.MenuOptions.Update)
         If bEditFlag Then
             M_CompanyId = CLSCompny.c_CompId
-            getview()
         End If
     End Sub
     Private Sub LoadDistrict() Handles btnRefresh.Click, txtCinPartner.KeyDown

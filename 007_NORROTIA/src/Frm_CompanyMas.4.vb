@@ -53,6 +53,10 @@ Partial Public Class Frm_CompanyMas
             .Data_Login.Id = id2
             .Data_Login.LoginName = txt_logname.Text
             .Data_Login.LoginPassword = txt_Password.Text
+            ' The login keeps the date it was created, as stored.
+            For Each r As DataRow In dt_companycommon.Tables("Login").Select("id = " & id2)
+                .Data_Login.DateCreated = CDA(r("DateCreated")).ToString
+            Next
             .AddLogin()
             .Data_CompanyMaster.Id = id4
             .Data_CompanyMaster.CompanyCIN = TextBox4.Text

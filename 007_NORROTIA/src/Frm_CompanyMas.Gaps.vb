@@ -294,20 +294,32 @@ Partial Class Frm_CompanyMas
         WebText_Password.UseSystemPasswordChar = True
         ' Escape closes the form (Frm_CompanyMas_KeyDown), which the form sees first only with KeyPreview.
         Me.KeyPreview = True
+        Dim cell As FlowLayoutPanel = Nothing, prev As Control = Nothing
         For Each c As Control In all.Concat(prefilled)
+            ' The radios of one choice are created one after the other (a Yes with a No is a whole pair):
+            ' they share a cell, so that ticking one unticks its partners only.
+            Dim partner As Boolean = TypeOf c Is RadioButton AndAlso TypeOf prev Is RadioButton AndAlso Not {"yes", "no"}.All(Function(w) cell.Controls.Cast(Of Control).Any(Function(r) r.Name.ToLower.Contains(w)))
+            prev = c
             Me.Controls.Remove(c)
             If Array.IndexOf(prefilled, c) >= 0 Then Continue For
             If (TypeOf c Is Label AndAlso c.Text = "") OrElse ((TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl) AndAlso c.Controls.Count = 0) Then Continue For
             If TypeOf c Is ButtonBase AndAlso c.Text = "" Then c.Text = c.Name
-            Dim cell As New FlowLayoutPanel With {.Width = 310, .Height = 28, .Margin = New Padding(2)}
-            cell.Controls.Add(New Label With {.Text = c.Name, .Width = 140, .AutoEllipsis = True})
+            If partner Then
+                cell.Width += 156
+            Else
+                cell = New FlowLayoutPanel With {.Width = 310, .Height = 28, .Margin = New Padding(2)}
+                cell.Controls.Add(New Label With {.Text = c.Name, .Width = 140, .AutoEllipsis = True})
+                pnl.Controls.Add(cell)
+            End If
             c.Width = 150
             cell.Controls.Add(c)
-            pnl.Controls.Add(cell)
         Next
         Me.Controls.Add(pnl)
         Me.Size = New Size(980, 640)
         Me.ResumeLayout()
+        ' The stored values of the company opened for update fill the fields once each choice sits with its
+        ' partners: a radio ticked before would untick every other radio of the form.
+        If bEditFlag Then getview()
     End Sub
     Private Sub osj()
     End Sub

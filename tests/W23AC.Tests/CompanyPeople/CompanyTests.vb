@@ -90,6 +90,33 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub CompanyChoicesTickAsPairsAndComeBackWithSameAsAboveStoredUnchangedBySave()
+            Dim main As New MdiMain
+            UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            Dim frm = OpenForUpdate(main)
+            Dim choices = {"rdb_VPrivatey", "rdb_vpubliclc", "rb_Listed", "rb_Unlisted", "rdb_verifiedyes", "rdb_VerifiedYes1", "rdb_IdentityV", "rdb_vsameasabv"}
+            Dim ticked = Function() String.Join("", choices.Select(Function(n) If(Field(Of RadioButton)(frm, n).Checked, 1, 0)))
+            ' Each clicked in turn: Public unticks Private only, Unlisted Listed only.
+            For Each n In choices
+                AssertPlaced(Field(Of RadioButton)(frm, n))
+                Field(Of RadioButton)(frm, n).PerformClick()
+            Next
+            Assert.Equal("01011111", ticked())
+            Field(Of Button)(frm, "Button_Save").PerformClick()
+            frm.Close()
+            Assert.Equal("2|1|1|1|1", String.Join("|", Query("select cast(FlagN12 as int), FlagN9, FlagN3, FlagN4, FlagN5 from tblCompanyMaster").Rows(0).ItemArray))
+            Dim stored = String.Join("|", Query("select * from tblCompanyMaster, Login").Rows(0).ItemArray)
+            ' Reopened, every stored choice is back (Listed/Unlisted is not stored), and an unchanged Save changes nothing.
+            frm = OpenForUpdate(main)
+            Assert.Equal("01001111", ticked())
+            Field(Of Button)(frm, "Button_Save").PerformClick()
+            Assert.Equal(stored, String.Join("|", Query("select * from tblCompanyMaster, Login").Rows(0).ItemArray))
+            gg_MdiMain = Nothing
+        End Sub
+
+        <Fact>
         Public Sub FirstPasswordSettingIsSavedAndTheCompanyListShowsEveryCompany()
             AddCompany("Beta Private Limited")
             ' What MdiMain.CheckPasswordSettings does with no setting stored yet.
