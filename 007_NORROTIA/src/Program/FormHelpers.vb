@@ -67,30 +67,15 @@ Public Module FormHelpers
                                  End Sub
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         If frm.MdiParent Is Nothing OrElse frm.MdiParent Is m_WatchedMdi Then Return
-        ' Mono tells a switch of screens by the Activated of the one now active (a click), by the Deactivate
-        ' of the one left (Ctrl+F6) or by the MDI area losing one (a close); a screen being added opens
-        ' under the program's culture.
+        ' Mono raises no one event on every switch of screens (Ctrl+F6 raises neither Activated nor
+        ' Deactivate, a close no Activated), but its message loop goes idle after each; a screen being
+        ' added opens under the program's culture.
+        If m_WatchedMdi Is Nothing Then AddHandler Application.Idle, AddressOf FollowActiveScreen
         m_WatchedMdi = frm.MdiParent
-        For Each child As Form In m_WatchedMdi.MdiChildren
-            AddHandler child.Activated, AddressOf FollowActiveScreen
-            AddHandler child.Deactivate, AddressOf FollowScreenLeft
-        Next
-        Dim client As MdiClient = m_WatchedMdi.Controls.OfType(Of MdiClient)().First()
-        AddHandler client.ControlRemoved, AddressOf FollowActiveScreen
-        AddHandler client.ControlAdded, Sub(s, e)
-                                            Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
-                                            AddHandler DirectCast(e.Control, Form).Activated, AddressOf FollowActiveScreen
-                                            AddHandler DirectCast(e.Control, Form).Deactivate, AddressOf FollowScreenLeft
-                                        End Sub
-        ' A launcher of the main menu runs, and builds what it opens, under the program's culture; the
-        ' active screen's culture holds again once it has run, or once the window it opened beside the
-        ' screens (a chooser) closes.
+        AddHandler m_WatchedMdi.Controls.OfType(Of MdiClient)().First().ControlAdded, Sub() Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
+        ' A launcher of the main menu runs, and builds what it opens, under the program's culture.
         For Each item As ToolStripMenuItem In MenuItems(m_WatchedMdi.MainMenuStrip.Items)
-            AddHandler item.DropDownItemClicked, Sub(s, e)
-                                                     m_OpenBeforeLaunch = Application.OpenForms.Cast(Of Form)().ToList()
-                                                     Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
-                                                 End Sub
-            AddHandler item.Click, AddressOf FollowAfterLaunch
+            AddHandler item.DropDownItemClicked, Sub() Threading.Thread.CurrentThread.CurrentCulture = m_ProgramCulture
         Next
     End Sub
 
@@ -103,38 +88,16 @@ Public Module FormHelpers
         Next
     End Function
 
-    ' Ctrl+F6 raises only the Deactivate of the screen left, the other being the active one already; a
-    ' screen being added deactivates the one before while that is still the active one.
-    Private Sub FollowScreenLeft(ByVal sender As Object, ByVal e As EventArgs)
-        If m_WatchedMdi.ActiveMdiChild IsNot sender Then FollowActiveScreen(sender, e)
-    End Sub
-
-    ' The windows open when a launcher of the main menu was chosen.
-    Private m_OpenBeforeLaunch As New List(Of Form)
-
-    ' Runs after the launcher's own Click handler, which was joined first.
-    Private Sub FollowAfterLaunch(ByVal sender As Object, ByVal e As EventArgs)
-        Dim opened As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.TopLevel AndAlso Not m_OpenBeforeLaunch.Contains(f))
-        If opened Is Nothing Then
-            FollowActiveScreen(sender, e)
-        Else
-            ' Followed once the window has closed and a screen it opens in its place is shown: on a timer's
-            ' tick, as Mono gives the thread its culture back after a BeginInvoke; the screens, painted
-            ' again as the window left them, are painted once more under the culture followed.
-            AddHandler opened.FormClosed, Sub()
-                                              Dim later As New System.Windows.Forms.Timer With {.Interval = 1, .Enabled = True}
-                                              AddHandler later.Tick, Sub()
-                                                                         later.Dispose()
-                                                                         FollowActiveScreen(sender, e)
-                                                                         Array.ForEach(m_WatchedMdi.MdiChildren, Sub(c) c.Invalidate(True))
-                                                                     End Sub
-                                          End Sub
-        End If
-    End Sub
-
+    ' Once the message loop is idle, the active screen's culture holds while the main window is the
+    ' active one (the one opened last where no window manager tells); a window beside it (a chooser,
+    ' a message) keeps the culture it was opened under. The screens are painted again in the culture
+    ' followed.
     Private Sub FollowActiveScreen(ByVal sender As Object, ByVal e As EventArgs)
-        Dim day As Boolean = m_DayFirstScreens.Contains(m_WatchedMdi.ActiveMdiChild)
-        Threading.Thread.CurrentThread.CurrentCulture = If(day, New Globalization.CultureInfo("en-GB"), m_ProgramCulture)
+        If m_DayFirstScreens.Count = 0 OrElse If(Form.ActiveForm, Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.TopLevel)) IsNot m_WatchedMdi Then Return
+        Dim culture As String = If(m_DayFirstScreens.Contains(m_WatchedMdi.ActiveMdiChild), "en-GB", m_ProgramCulture.Name)
+        If Globalization.CultureInfo.CurrentCulture.Name = culture Then Return
+        Threading.Thread.CurrentThread.CurrentCulture = If(culture = "en-GB", New Globalization.CultureInfo(culture), m_ProgramCulture)
+        m_WatchedMdi.Invalidate(True)
     End Sub
 
     ' Date patterns offered for the documents' dates.

@@ -128,10 +128,12 @@ Namespace Registers
                 Not p.Controls.Cast(Of Control)().Any(Function(s) s.Visible AndAlso p.Controls.GetChildIndex(s) < p.Controls.GetChildIndex(c) AndAlso s.Bounds.IntersectsWith(c.Bounds))
         End Function
 
+        ''' <summary>The waiting events handled, then the message loop gone idle, as Application.Run goes after them.</summary>
         Protected Shared Sub Pump()
             For i As Integer = 1 To 5
                 Application.DoEvents()
             Next
+            Application.RaiseIdle(EventArgs.Empty)
         End Sub
 
         ''' <summary>A screen opened in a main window the size of a 1280x1024 screen, as its launcher opens it.</summary>

@@ -336,11 +336,12 @@ Namespace Registers
                                                  chooserCulture = Globalization.CultureInfo.CurrentCulture.Name
                                                  f.Close()
                                              End Sub
-            ' SH-6 opened beside it and SH-3 closed first: SH-6 still reads its dates day first, as it writes them.
+            ' SH-6 opened beside it and SH-3 closed first: SH-6, clicked on, still reads its dates day first, as it writes them.
             Dim sh6 = Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
             Assert.Equal(start.Name, chooserCulture)
             frm.Activate()
             Field(Of Button)(frm, "btn_Close").PerformClick()
+            sh6.Activate()
             Pump()
             grid = Member(Of DataGridView)(sh6, "grd__reg_FormSH2")
             TypeIn(grid, 0, 2, "10")
@@ -361,6 +362,37 @@ Namespace Registers
             Pump()
             Assert.True(1 = Rows("SELECT * FROM CHG_7").Rows.Count, String.Join(" | ", Messages))
             Assert.Equal(20230605L, CLng(Rows("SELECT * FROM CHG_7").Rows(0)("Date_Ragistrion")))
+        End Sub
+        <Fact>
+        Public Sub SweatEquityRegisterRunsDayFirstExactlyWhileItIsTheActiveScreen()
+            ' SH-3 with a row saved and listed again (its dates as dd/MM/yy text).
+            Dim start = Globalization.CultureInfo.CurrentCulture.Name
+            Dim sh3 = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
+            Dim grid = Member(Of DataGridView)(sh3, "grd__reg_FormSH2")
+            TypeIn(grid, 0, 2, "Group A")
+            For Each c In {5, 6, 7, 16, 18}
+                TypeIn(grid, 0, c, New Date(2023, 11, 10 + c).ToString("d"))
+            Next
+            For Each c In {8, 9, 10, 11, 12, 19, 21}
+                TypeIn(grid, 0, c, "1")
+            Next
+            Field(Of Button)(sh3, "btn_save").PerformClick()
+            ' SH-3 and a director master switched by Ctrl+F6 and Ctrl+Shift+F6 as Mono handles them.
+            Launch(Of Frm_DirectorMas)("DirectorsInforamtionMenuItem")
+            For i = 1 To 8
+                GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(gg_MdiMain.ActiveMdiChild, {New Windows.Forms.Message(), Keys.Control Or Keys.F6 Or If(i Mod 2 = 0, Keys.Shift, Keys.None)})
+                Pump()
+                Assert.Equal(If(i Mod 2 = 1, "FormSH_3 en-GB", "Frm_DirectorMas " & start), gg_MdiMain.ActiveMdiChild.Name & " " & Globalization.CultureInfo.CurrentCulture.Name)
+            Next
+            ' SH-6, CHG-7 and MBP-3 opened beside them, MBP-3 closed by its Close button: SH-3 saves its row.
+            Launch(Of FormSH_6)("SH_6ToolStripMenuItem")
+            Launch(Of FormCHG7)("CHG_75ToolStripMenuItem")
+            Field(Of Button)(Launch(Of RegisterMBP_3)("MBP_3ToolStripMenuItem"), "btn_Close").PerformClick()
+            Pump()
+            TypeIn(grid, 0, 2, "Group B")
+            Field(Of Button)(sh3, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({"Group B|20231117"}, Rows("SELECT * FROM Tbl_SHReg3").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Issue_Date"))))
         End Sub
         <Fact>
         Public Sub InvestmentsRegisterSavesTheRowsTypedAndListsThemOnReopen()
