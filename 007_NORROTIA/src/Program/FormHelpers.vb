@@ -97,7 +97,15 @@ Public Module FormHelpers
         Dim culture As String = If(m_DayFirstScreens.Contains(m_WatchedMdi.ActiveMdiChild), "en-GB", m_ProgramCulture.Name)
         If Globalization.CultureInfo.CurrentCulture.Name = culture Then Return
         Threading.Thread.CurrentThread.CurrentCulture = If(culture = "en-GB", New Globalization.CultureInfo(culture), m_ProgramCulture)
-        m_WatchedMdi.Invalidate(True)
+        Repaint(m_WatchedMdi)
+    End Sub
+
+    ' Each control painted again (Mono's Invalidate(True) reaches the direct children only).
+    Private Sub Repaint(ByVal c As Control)
+        c.Invalidate()
+        For Each inner As Control In c.Controls
+            Repaint(inner)
+        Next
     End Sub
 
     ' Date patterns offered for the documents' dates.
