@@ -871,7 +871,7 @@ Partial Class frm_DetlSpecBnkNotes
         Me.btn_save.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_save.Location = New System.Drawing.Point(249, 151)
+        Me.btn_save.Location = New System.Drawing.Point(249, 183)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(110, 26)
         Me.btn_save.TabIndex = 22
@@ -884,7 +884,7 @@ Partial Class frm_DetlSpecBnkNotes
         Me.btn_Close.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(17, 151)
+        Me.btn_Close.Location = New System.Drawing.Point(17, 183)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(110, 26)
         Me.btn_Close.TabIndex = 21
@@ -899,7 +899,7 @@ Partial Class frm_DetlSpecBnkNotes
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(369, 188)
+        Me.ClientSize = New System.Drawing.Size(369, 216)
         Me.Controls.Add(Me.GradientPanel2)
         Me.KeyPreview = True
         Me.Name = "frm_DetlSpecBnkNotes"

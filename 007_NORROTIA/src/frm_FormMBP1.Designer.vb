@@ -254,7 +254,7 @@ Partial Class frm_FormMBP1
         '
         'btn_GetDetails
         '
-        Me.btn_GetDetails.Location = New System.Drawing.Point(389, 478)
+        Me.btn_GetDetails.Location = New System.Drawing.Point(512, 523)
         Me.btn_GetDetails.Name = "btn_GetDetails"
         Me.btn_GetDetails.Size = New System.Drawing.Size(117, 30)
         Me.btn_GetDetails.TabIndex = 28

@@ -58,5 +58,10 @@ Partial Class frm_FormMBP1
     Private XMLTABLE_FORM35_DIRECTOR_DETAILS As String = ""
     Private XMLTEXTBOX_DEFAULT_LENGTH As String = ""
     Private XML_DATE_MMM_Format As String = "dd-MMM-yyyy"
-    Private objCompany As Object
+    ' The main window, whose GetCin gives the company's CIN (as the director master asks it).
+    Private ReadOnly Property objCompany As MdiMain
+        Get
+            Return gg_MdiMain
+        End Get
+    End Property
 End Class

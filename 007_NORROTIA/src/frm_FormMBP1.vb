@@ -568,9 +568,9 @@ Public Class frm_FormMBP1
                 For Each item As Cls_DirectoryPrefil In DIRlist
                     If item.Company_Name.Trim.Length > 0 Then
                         Me.grd_NoticeDetails.Rows.Add()
-                        Me.grd_NoticeDetails.Rows(cin).Cells(0).Value = item.Begin_date
+                        Me.grd_NoticeDetails.Rows(cin).Cells(3).Value = item.Begin_date
                         Me.grd_NoticeDetails.Rows(cin).Cells(1).Value = item.CIN_FCRN
-                        Me.grd_NoticeDetails.Rows(cin).Cells(2).Value = item.Company_Name
+                        Me.grd_NoticeDetails.Rows(cin).Cells(0).Value = item.Company_Name
                         cin += 1
                         Application.DoEvents()
                     End If

@@ -40,9 +40,12 @@ Namespace CompanyPeople
 
         ' The MCA portal on this machine (the McaHost setting): the captcha image, the company's signatories
         ' by CIN (a director by DIN, a secretary by PAN), a director's companies by DIN and an empty page for
-        ' any other request.
+        ' any other request. MBP-1's tests ask it too.
         Private ReadOnly m_McaRequests As New List(Of String)
         Private Sub StartMcaHost()
+            StartMcaHost(m_McaRequests)
+        End Sub
+        Friend Shared Sub StartMcaHost(ByVal requests As List(Of String))
             Dim probe As New Global.System.Net.Sockets.TcpListener(Global.System.Net.IPAddress.Loopback, 0)
             probe.Start()
             Dim port As Integer = CType(probe.LocalEndpoint, Global.System.Net.IPEndPoint).Port
@@ -64,7 +67,7 @@ Namespace CompanyPeople
                                                    Try
                                                        Do
                                                            Dim ctx = host.GetContext()
-                                                           m_McaRequests.Add(ctx.Request.Url.AbsolutePath & "?" & New IO.StreamReader(ctx.Request.InputStream).ReadToEnd())
+                                                           requests.Add(ctx.Request.Url.AbsolutePath & "?" & New IO.StreamReader(ctx.Request.InputStream).ReadToEnd())
                                                            Dim body As Byte() = If(ctx.Request.Url.AbsolutePath.Contains("captcha"), captcha, If(ctx.Request.Url.AbsolutePath.Contains("searchByCin"), signatories, If(ctx.Request.Url.AbsolutePath.Contains("DirectorDetails"), directorships, Text.Encoding.ASCII.GetBytes("<html></html>"))))
                                                            ' Its length sent, as a portal sends it: the client keeps the connection for the next request.
                                                            ctx.Response.ContentLength64 = body.Length

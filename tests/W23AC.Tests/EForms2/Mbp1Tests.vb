@@ -7,23 +7,32 @@ Namespace EForms2
     Public Class Mbp1Tests
         Inherits EFormTestBase
 
-        <Fact>
-        Public Sub Mbp1SavesTheChosenDirectorsNoticeForTheYearAndShowsItAgainThroughTheChooser()
+        ' Two directors at the director master, and MBP-1 opened from its menu item.
+        Private Function OpenWithTwoDirectors(ByRef main As MdiMain, ByRef launch As Action) As frm_FormMBP1
             Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb"))
                 con.Open()
                 Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO DirectorMast (DIN, FName, LName) VALUES ('01234567', 'Asha', 'Rao'), ('07654321', 'Vikram', 'Sen')", con)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
-            Dim main As New MdiMain
-            m_UnderTest.Add(main)
-            gg_MdiMain = main
-            main.Show()
-            Dim launch As Action = Sub() GetType(MdiMain).GetMethod("ITRRIT_Form1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            Dim shown As New MdiMain
+            m_UnderTest.Add(shown)
+            gg_MdiMain = shown
+            shown.Size = New Drawing.Size(1280, 1024)
+            shown.Show()
+            launch = Sub() GetType(MdiMain).GetMethod("ITRRIT_Form1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(shown, Nothing)
             launch()
             Pump()
+            main = shown
             Dim f = main.MdiChildren.OfType(Of frm_FormMBP1)().Single()
             m_UnderTest.Add(f)
+            Return f
+        End Function
+
+        <Fact>
+        Public Sub Mbp1SavesTheChosenDirectorsNoticeForTheYearAndShowsItAgainThroughTheChooser()
+            Dim main As MdiMain = Nothing, launch As Action = Nothing
+            Dim f = OpenWithTwoDirectors(main, launch)
             Dim director = Member(Of WebControl.WebCombo)(f, "cmb_NameOfDir")
             Assert.Equal(2, director.Items.Count)
             director.SelectedIndex = director.FindStringExact("Vikram Sen ")
@@ -87,6 +96,26 @@ Namespace EForms2
             For Each printed In {"Gamma LLP", "Beta Private Limited", "U12345MH2010PTC012345", "Director"}
                 Assert.Contains(printed, page)
             Next
+            gg_MdiMain = Nothing
+        End Sub
+
+        <Fact>
+        Public Sub Mbp1UpdateSelectedListFillsTheFirstDirectorsCompaniesFromTheMcaHostAndSavesThem()
+            Dim requests As New List(Of String)
+            CompanyPeople.PeopleTests.StartMcaHost(requests)
+            Dim main As MdiMain = Nothing, launch As Action = Nothing
+            Dim f = OpenWithTwoDirectors(main, launch)
+            ' Only the first director is looked up online, by the DIN the director master holds.
+            Member(Of WebControl.WebCombo)(f, "cmb_NameOfDir").SelectedIndex = 0
+            Press(Member(Of Button)(f, "btn_GetDetails"))
+            Assert.Contains(m_Closed, Function(m) m.Contains("Prefilled data are added to List."))
+            Assert.Contains(requests, Function(r) r.Contains("DirectorDetails") AndAlso r.Contains("din=01234567"))
+            Dim grid = Member(Of DataGridView)(f, "grd_NoticeDetails")
+            Assert.Equal({"Beta Private Limited", "U11111MH2001PTC111111", "04/01/2020"}, {0, 1, 3}.Select(Function(i) CStr(grid.Rows(0).Cells(i).Value)))
+            Member(Of TextBox)(f, "txt_Place").Text = "Pune"
+            Member(Of DateTimePicker)(f, "dtp_Date").Checked = True
+            Press(Member(Of Button)(f, "btn_save"))
+            Assert.Equal("Beta Private Limited", Rows("SELECT NameOfCompany FROM tbl_FormMBP1").Rows(0)(0))
             gg_MdiMain = Nothing
         End Sub
     End Class

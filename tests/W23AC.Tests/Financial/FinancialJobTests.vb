@@ -219,6 +219,12 @@ Namespace Financial
             Dim frm As New frm_DetlSpecBnkNotes
             frm.sendoption("SBN")
             Open(frm)
+            ' Save and Close sit in their panel, and nothing in front of either holds its middle.
+            For Each b In {"btn_save", "btn_Close"}.Select(Function(n) Field(Of Button)(frm, n))
+                Dim middle As New Drawing.Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2)
+                Assert.True(b.Parent.ClientRectangle.Contains(b.Bounds), b.Name)
+                Assert.Same(b, b.Parent.Controls.Cast(Of Control)().First(Function(c) c.Visible AndAlso c.Bounds.Contains(middle)))
+            Next
             Click(frm, "btn_save")
             Assert.Equal(15, Rows("SELECT * FROM AOC4_SBN").Count)
             Field(Of TextBox)(frm, "txt_SBN_ClosCash_Old").Text = "5000"
@@ -226,6 +232,8 @@ Namespace Financial
             Assert.Equal("6200", Field(Of TextBox)(frm, "txt_Tot_ClosCash_Old").Text)
             Click(frm, "btn_save")
             Assert.Equal(15, Rows("SELECT * FROM AOC4_SBN WHERE Fyear = 2023").Count)
+            Click(frm, "btn_Close")
+            Assert.True(frm.IsDisposed)
 
             Dim again As New frm_DetlSpecBnkNotes
             again.sendoption("SBN")
