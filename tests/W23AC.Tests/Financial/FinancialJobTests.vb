@@ -230,6 +230,8 @@ Namespace Financial
             Field(Of TextBox)(frm, "txt_SBN_ClosCash_Old").Text = "5000"
             Field(Of TextBox)(frm, "txt_OtherDn_ClosCash_Old").Text = "1200"
             Assert.Equal("6200", Field(Of TextBox)(frm, "txt_Tot_ClosCash_Old").Text)
+            ' A total typed into a box the user sees (the others lie under the totals) is kept as typed.
+            Field(Of TextBox)(frm, "txt_Tot_PermtdPayments").Text = "300"
             Click(frm, "btn_save")
             Assert.Equal(15, Rows("SELECT * FROM AOC4_SBN WHERE Fyear = 2023").Count)
             Click(frm, "btn_Close")
@@ -239,6 +241,7 @@ Namespace Financial
             again.sendoption("SBN")
             Open(again)
             Assert.Equal("6200", Field(Of TextBox)(again, "txt_Tot_ClosCash_Old").Text)
+            Assert.Equal("300", Field(Of TextBox)(again, "txt_Tot_PermtdPayments").Text)
             Click(again, "btn_next")
             Assert.Contains(gg_MdiMain.MdiChildren, Function(f) TypeOf f Is frm_DetailswrtCompaniesNew)
         End Sub
