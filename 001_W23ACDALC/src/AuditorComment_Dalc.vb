@@ -69,10 +69,10 @@ Public Class AuditorComment_Dalc
         Dim ret As Boolean
 
         ret = False
+        objWebException = webexception
         Try
             If objConnection.Open Then
                 If objConnection.BeginTransaction Then
-                    objWebException = webexception
                     For Each auditcomm In alist_AuditorComment
                         If auditcomm.Id = 0 Then
                             OleDbCmd = New OleDbCommand
@@ -98,6 +98,9 @@ Public Class AuditorComment_Dalc
                                     objWebException.Message = Convert.ToString("DBERR")
                                     Exit For
                                 End If
+                            Else
+                                objWebException.Message = Convert.ToString("DBERR")
+                                Exit For
                             End If
                         End If
                         If objWebException.Message = "DBERR" Then
