@@ -67,10 +67,10 @@ Public Class Autofill_DALC
         Dim ret As Boolean
 
         ret = False
+        objWebException = webexception
         Try
             If objConnection.Open Then
                 If objConnection.BeginTransaction Then
-                    objWebException = webexception
                     For Each auditcomm In alist_Autofill
                         If auditcomm.Id = 0 Then
                             OleDbCmd = New OleDbCommand
@@ -95,6 +95,9 @@ Public Class Autofill_DALC
                                     objWebException.Message = Convert.ToString("DBERR")
                                     Exit For
                                 End If
+                            Else
+                                objWebException.Message = Convert.ToString("DBERR")
+                                Exit For
                             End If
                         End If
                         If objWebException.Message = "DBERR" Then
