@@ -131,6 +131,7 @@ Imports BrasatiaException
                 webex.Message = W23ACIC.CommonMessages.Err_5
             End If
         Catch ex As Exception
+            webex.Message = W23ACIC.CommonMessages.Err_5
         Finally
             ' Commits only when the last insert set Err_1. Any other message, including one left
             ' after a swallowed exception, rolls back.
@@ -139,6 +140,7 @@ Imports BrasatiaException
             Else
                 constr.RollBack()
                 RetBool = False
+                Id = 0
             End If
             Dim b As Boolean = constr.Close
             constr = Nothing

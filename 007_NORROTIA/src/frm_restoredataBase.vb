@@ -222,7 +222,7 @@ Public Class frm_restoredataBase
                             ' copied.
                             Vh_Assesseeid = VhlBackUp_BLL.UpdateDatabase_Assessee(NewID)
                             Vh_Assesseeid = VhlBackUp_BLL.InsertAssesse(VhBrasatiaException)
-                            If Vh_Assesseeid >= 0 Then
+                            If Vh_Assesseeid > 0 Then
                                 VhFileSystemObject = New FileSystemObject()
                                 ' The data file is renamed from the backup ID to the new ID,
                                 ' overwriting any existing file. For example, ID 5 inserted as 12
@@ -312,7 +312,7 @@ Public Class frm_restoredataBase
                             If Not drpath Then
                                 RstData(ID, VhDisplayName, vhCompanyName, vh_password, logid)
                                 Vh_Assesseeid = VhlBackUp_BLL.InsertAssesse(VhBrasatiaException)
-                                If Vh_Assesseeid >= 0 Then
+                                If Vh_Assesseeid > 0 Then
                                     VhFileSystemObject = New FileSystemObject()
                                     VhFileSystemObject.CopyFile(Application.StartupPath & "\backup_Company\" & ID & ".mdb", Application.StartupPath & "\" & Vh_Assesseeid & ".mdb", True)
                                 End If
@@ -381,7 +381,7 @@ Public Class frm_restoredataBase
                     ' whatever drpath holds.
                     RstData(ID, VhDisplayName, vhCompanyName, vh_password, logid)
                     Vh_Assesseeid = VhlBackUp_BLL.InsertAssesse(VhBrasatiaException)
-                    If Vh_Assesseeid >= 0 Then
+                    If Vh_Assesseeid > 0 Then
                         VhFileSystemObject = New FileSystemObject()
                         VhFileSystemObject.CopyFile(Application.StartupPath & "\backup_Company\" & ID & ".mdb", Application.StartupPath & "\" & Vh_Assesseeid & ".mdb", True)
                     End If

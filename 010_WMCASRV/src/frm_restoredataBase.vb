@@ -341,9 +341,9 @@ Public Class frm_restoredataBase
                         DalcInsert = DALC.UpdateDatabase(PositionLayer)
                         DalcInsert = DALC.Insertassese(arr_extract, objwebEx)
 
-                        ' A negative result skips the file copy; zero or more is used as the new
+                        ' Zero or less (a rolled-back insert) skips the file copy; above zero is used as the new
                         ' company id.
-                        If DalcInsert >= 0 Then
+                        If DalcInsert > 0 Then
                             obj_file = New FileSystemObject
                             ' Source is StartupPath, COMPANY_BACKUP_DATABACE_PATCH, the backup id
                             ' and COMPANY_BACKUP_DATABACE_NAME; the destination uses
@@ -371,7 +371,7 @@ Public Class frm_restoredataBase
                             Loop While ch <= 3
                             Call EditList(PositionAssessee, NameAssessee, displayname, login, pass)
                             DalcInsert = DALC.Insertassese(arr_extract, objwebEx)
-                            If DalcInsert >= 0 Then
+                            If DalcInsert > 0 Then
                                 obj_file = New FileSystemObject
                                 obj_file.CopyFile(System.Windows.Forms.Application.StartupPath & COMPANY_BACKUP_DATABACE_PATCH & PositionAssessee & COMPANY_BACKUP_DATABACE_NAME, System.Windows.Forms.Application.StartupPath & COMPANY_DATABACE_PATCH & DalcInsert & COMPANY_BACKUP_DATABACE_NAME, True)
                             End If
@@ -380,7 +380,7 @@ Public Class frm_restoredataBase
                 Else
                     Call EditList(PositionAssessee, NameAssessee, displayname, login, pass)
                     DalcInsert = DALC.Insertassese(arr_extract, objwebEx)
-                    If DalcInsert >= 0 Then
+                    If DalcInsert > 0 Then
                         obj_file = New FileSystemObject
                         obj_file.CopyFile(System.Windows.Forms.Application.StartupPath & COMPANY_BACKUP_DATABACE_PATCH & PositionAssessee & COMPANY_BACKUP_DATABACE_NAME, System.Windows.Forms.Application.StartupPath & COMPANY_DATABACE_PATCH & DalcInsert & COMPANY_BACKUP_DATABACE_NAME, True)
                     End If
