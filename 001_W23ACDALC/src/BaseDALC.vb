@@ -41,6 +41,7 @@ Public Class BaseDALC
     End Function
     Public Function Insert(ByVal objEntity As List(Of W23ACEntity.EntityPChild), ByRef webexception As BrasatiaException.BrasatiaException) As Object
         Dim ret As Object = False
+        webex = webexception
         Try
             If con.Open Then
                 If con.BeginTransaction Then
@@ -238,6 +239,7 @@ Public Class BaseDALC
                         Dim rec As Integer = con.ExecuteNonQuery(comm)
                     End If
                 Next
+                webex.Message = Brasatia.Web.Const23Ac.SUCCESS_SAVE
             Else
                 webex.Message = Brasatia.Web.Const23Ac.ERR_DATABASE
             End If
