@@ -56,6 +56,7 @@ Public Class BoardMaster_DALC
                 GetRecord = con.GetDataSet(cmd, qlist, ql)
             End If
         Catch ex As Exception
+            Throw
         Finally
             Dim success As Boolean = con.Close()
             cmd = Nothing
@@ -116,8 +117,8 @@ Public Class BoardMaster_DALC
         Finally
             If webex.Message = Brasatia.Web.Const23Ac.SUCCESS_SAVE Then
                 Dim success1 As Boolean = con.Commit()
-            Else
                 DeletePCRecord1 = True
+            Else
                 con.RollBack()
 
 
