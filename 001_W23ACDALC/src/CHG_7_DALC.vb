@@ -95,7 +95,11 @@ Public Class CHG_7_DALC
                         End If
 
                     Next
+                Else
+                    web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.TableRuletoCHGNew
                 End If
+            Else
+                web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.TableRuletoCHGNew
             End If
         Catch ex As Exception
             web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.TableRuletoCHGNew
@@ -180,8 +184,8 @@ Public Class CHG_7_DALC
 #Region "DeleteRec"
 
     ''' <summary>
-    ''' Deletes one row by Id in a transaction. The return value is True when the delete rolled
-    ''' back, because no row matched or an error occurred, and False when it committed. The caller's
+    ''' Deletes one row by Id in a transaction. The return value is True when the delete committed,
+    ''' and False when it rolled back because no row matched or an error occurred. The caller's
     ''' object carries "Success" or the error text.
     ''' </summary>
     Public Function DeleteRec(ByVal id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
@@ -205,7 +209,11 @@ Public Class CHG_7_DALC
                         web_Exception.Message = "Error in Deleting Data from " & DatabaseSetup.TableRuletoCHGNew
                     End If
 
+                Else
+                    web_Exception.Message = "Error in Deleting Data from " & DatabaseSetup.TableRuletoCHGNew
                 End If
+            Else
+                web_Exception.Message = "Error in Deleting Data from " & DatabaseSetup.TableRuletoCHGNew
             End If
         Catch ex As Exception
 
@@ -215,8 +223,8 @@ Public Class CHG_7_DALC
             If web_Exception.Message = "Success" Then
 
                 Dim val1 As Boolean = Con.Commit()
-            Else
                 blnReturn = True
+            Else
                 Dim val As Boolean = Con.RollBack()
             End If
 
@@ -233,10 +241,9 @@ Public Class CHG_7_DALC
 
     ''' <summary>
     ''' Deletes every Id in the list in one transaction, reusing one command and clearing its
-    ''' parameters before each Id so only the current value is bound. The loop does not stop on a
-    ''' miss, so the message reflects the last Id only. With ids 3 and 9, where 3 matches nothing
-    ''' and 9 is deleted, the message ends as "Success" and the transaction commits. Return values
-    ''' follow DeleteRec: True on rollback, False on commit.
+    ''' parameters before each Id so only the current value is bound. The loop stops at the first
+    ''' Id that matches nothing, and the whole batch rolls back. Return values follow DeleteRec:
+    ''' True on commit, False on rollback.
     ''' </summary>
     Public Function DeleteRecEX(ByVal alist_id As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim Cmd As System.Data.OleDb.OleDbCommand
@@ -262,7 +269,7 @@ Public Class CHG_7_DALC
 
                         Else
                             web_Exception.Message = "Error in Deleting Data from " & DatabaseSetup.TableRuletoCHGNew
-
+                            Exit For
 
                         End If
 
@@ -280,8 +287,8 @@ Public Class CHG_7_DALC
             If web_Exception.Message = "Success" Then
 
                 Dim val1 As Boolean = Con.Commit()
-            Else
                 blnReturn = True
+            Else
                 Dim val As Boolean = Con.RollBack()
             End If
 
