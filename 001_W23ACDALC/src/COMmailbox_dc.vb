@@ -234,10 +234,12 @@ Public Class ComDetailMaster
                 Me.webexception.Message = e23.DBConnection_Rollback
             End If
         Catch ex As Exception
+            Me.webexception.Message = e23.DBConnection_Rollback
+            Me.webexception.DatabaseError = ex.Message
         Finally
             ' Commit or rollback is decided only by comparing Message with
-            ' e23.DBConnection_Commit. The catch block writes nothing, so after an exception this
-            ' test sees whatever Message held when it was thrown.
+            ' e23.DBConnection_Commit. The catch block sets the rollback value, so after an
+            ' exception this test rolls back.
             If Me.webexception.Message = (e23.DBConnection_Commit) Then
                 conn.Commit()
             Else
@@ -310,6 +312,8 @@ Public Class ComDetailMaster
                 Me.webexception.Message = e23.DBConnection_Rollback
             End If
         Catch ex As Exception
+            Me.webexception.Message = e23.DBConnection_Rollback
+            Me.webexception.DatabaseError = ex.Message
         Finally
             ' As in Insert, the Message value alone chooses between Commit and RollBack, and a
             ' rollback makes the method return True.
