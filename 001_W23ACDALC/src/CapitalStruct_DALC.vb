@@ -60,10 +60,10 @@ Public Class CapitalStruct_DALC
         Dim Con As New ConClass(Con_String)
         Dim Cmd As System.Data.OleDb.OleDbCommand
         Dim _CapStruct As CapitalStructure
+        web_Exception = webexception
         Try
             If Con.Open() Then
                 If Con.BeginTransaction() Then
-                web_Exception = webexception
                 Dim rowno As Integer
                 For Each _CapStruct In alist_CapStruct
                     If _CapStruct.Id = 0 Then
@@ -87,6 +87,9 @@ Public Class CapitalStruct_DALC
                                 web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCapitalStru
                                 Exit For
                             End If
+                        Else
+                            web_Exception.Message = "Error in inserting Data in " & DatabaseSetup.DBCapitalStru
+                            Exit For
                         End If
                     End If
                     ' An insert that changed no rows only sets the message, so this check is what
