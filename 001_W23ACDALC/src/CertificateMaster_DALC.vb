@@ -60,9 +60,9 @@ Public Class CertificateMaster_DALC
         Dim Cmd As System.Data.OleDb.OleDbCommand
         Dim _CertificateMaster As CertificateMaster
         Try
+            web_Exception = webexception
             If Con.Open() Then
                 If Con.BeginTransaction() Then
-                web_Exception = webexception
                 Dim rowno As Integer
                 For Each _CertificateMaster In alist_Certificate
                     If _CertificateMaster.ID = 0 Then
@@ -86,6 +86,9 @@ Public Class CertificateMaster_DALC
                                 web_Exception.Message = "Error in inserting Data in " & CertificateTable
                                 Exit For
                             End If
+                        Else
+                            web_Exception.Message = "Error in inserting Data in " & CertificateTable
+                            Exit For
                         End If
                     End If
                     ' An insert that changed no rows only sets the message, so this check is what
