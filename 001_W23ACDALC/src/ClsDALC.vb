@@ -145,7 +145,7 @@ Public Class StorePFX
                     If objConnection.ExecuteNonQuery(objcmd) > 0 Then
                         objcmd = New OleDbCommand()
                         objcmd.CommandType = CommandType.Text
-                        objcmd.CommandText = "Delete from Cert info_Cert data where Cert_DataId=" & Id
+                        objcmd.CommandText = "Delete from [Cert info_Cert data] where Cert_DataId=" & Id
                         If objConnection.ExecuteNonQuery(objcmd) > 0 Then
                             objcmd = New OleDbCommand()
                             objcmd.CommandType = CommandType.Text
