@@ -63,6 +63,7 @@ Public Class CompanyMaster
         ' AsseesseeLogin at index 2, and the whole list is also handed to ComDetailMaster.Insert.
         ' The three rows are inserted under one transaction. Then the company's database file is
         ' created and its details are written, and only a MESSAGE_SUCCESS outcome commits.
+        objException = webexception
         objConnect = New ConClass(DatabaseSetup.DBOrganisation)
         Dim ilCompany As Integer
         Dim ilLogin As Integer
@@ -81,7 +82,7 @@ Public Class CompanyMaster
                 'Begin Transaction
                 If objConnect.BeginTransaction Then
                     ' The ArrayList items are converted implicitly. An item of another type throws
-                    ' InvalidCastException, which the empty Catch absorbs, and Finally then
+                    ' InvalidCastException, which the Catch records as a failure, and Finally then
                     ' decides the outcome from Message.
                     objCompany = alist_Company.Item(0)
                     objException = webexception
@@ -161,10 +162,11 @@ Public Class CompanyMaster
             End If
 
         Catch ex As Exception
-
+            objException.Message = DatabaseSetup.MESSAGE_FAILED
+            objException.DatabaseError = ex.Message
         Finally
-            ' Only the exact MESSAGE_SUCCESS text commits. Any other value, including one left by
-            ' an exception swallowed above, rolls back all three inserts and makes the function
+            ' Only the exact MESSAGE_SUCCESS text commits. Any other value, including one set by
+            ' an exception caught above, rolls back all three inserts and makes the function
             ' return False.
             If objException.Message = DatabaseSetup.MESSAGE_SUCCESS Then
                 objConnect.Commit()
@@ -186,6 +188,7 @@ Public Class CompanyMaster
     Public Function Insert(ByVal alist_Company As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException, ByRef CompId As Integer) As Boolean
         ' Follows the same steps and list layout as the Insert overload above and also reports the
         ' new company id through CompId.
+        objException = webexception
         objConnect = New ConClass(DatabaseSetup.DBOrganisation)
         Dim ilCompany As Integer
         Dim bReturn As Boolean = True
@@ -266,7 +269,8 @@ Public Class CompanyMaster
             End If
 
         Catch ex As Exception
-
+            objException.Message = DatabaseSetup.MESSAGE_FAILED
+            objException.DatabaseError = ex.Message
         Finally
             If objException.Message = DatabaseSetup.MESSAGE_SUCCESS Then
                 objConnect.Commit()
@@ -336,10 +340,9 @@ Public Class CompanyMaster
     ''' </summary>
     Public Function CheckOrgDatabaseExist() As Boolean
         Dim bReturn As Boolean = False
-        ' DBPath and DBOrganisation are joined with no separator here, unlike the "\" used for the
-        ' per-company paths. The check only succeeds when one of the two strings supplies the
-        ' backslash.
-        If System.IO.File.Exists(DatabaseSetup.DBPath & DatabaseSetup.DBOrganisation) Then
+        ' DBPath is the database file itself: CreateAccessConnection registers DBOrganisation with
+        ' DBPath as its Data Source, and CreateDatabase copies DBPath.
+        If System.IO.File.Exists(DatabaseSetup.DBPath) Then
             bReturn = True
         End If
         Return bReturn
@@ -501,6 +504,7 @@ Public Class CompanyMaster
         ' the full list to ComDetailMaster.Update for the company's own database. Each update must
         ' affect at least one row, so an id that no longer matches a row fails and rolls
         ' everything back.
+        objException = webexception
         objConnect = New ConClass(DatabaseSetup.DBOrganisation)
         Dim bReturn As Boolean = True
         Dim objCompany As CompanyList
@@ -551,6 +555,8 @@ Public Class CompanyMaster
             End If
 
         Catch ex As Exception
+            objException.Message = DatabaseSetup.MESSAGE_FAILED
+            objException.DatabaseError = ex.Message
         Finally
             If objException.Message = DatabaseSetup.MESSAGE_SUCCESS Then
                 objConnect.Commit()
@@ -827,7 +833,9 @@ Public Class CompanyMaster
 
             End If
         Catch ex As Exception
-
+            If Not objConnect Is Nothing Then
+                objConnect.Close()
+            End If
         End Try
 
         Return ds_GetDetails
@@ -890,6 +898,7 @@ Public Class CompanyMaster
         ' DEFAULT_ZERO are inserted and the rest are updated. The first failure stops the loop,
         ' and Finally then rolls back every earlier item, so the list is saved in full or not at
         ' all.
+        objException = webexception
         Dim objConnect As New ConClass(DatabaseSetup.DBOrganisation)
         Dim ilReturnID As Integer
         Dim bReturnStatus As Boolean = True
@@ -922,6 +931,9 @@ Public Class CompanyMaster
                                     objException.Message = DatabaseSetup.MESSAGE_FAILED
                                     Exit For
                                 End If
+                            Else
+                                objException.Message = DatabaseSetup.MESSAGE_FAILED
+                                Exit For
                             End If
                         End If
                     Next
