@@ -65,9 +65,8 @@ Partial Public Class ConClass
     ''' <remarks></remarks>
     Public ReadOnly Property TransactionStarted() As Boolean
         Get
-            ' BeginTransaction sets this, and only a successful Commit or RollBack clears it.
-            ' While it is True, every command run here is enlisted in tran, except in
-            ' GetTableSchema.
+            ' BeginTransaction sets this, and only a successful Commit, RollBack or Close clears it.
+            ' While it is True, every command run here is enlisted in tran.
             Return TranStarted
         End Get
     End Property
@@ -125,6 +124,7 @@ Partial Public Class ConClass
             Try
                 ' A new connection object is built on each call from the string captured at
                 ' construction, so later changes to the shared cache do not affect this instance.
+                If ConOpened Then Close()
                 cn = New OleDb.OleDbConnection(ConnectionString)
                 cn.Open()
                 Status = True
@@ -158,8 +158,9 @@ Partial Public Class ConClass
         Catch ex As Exception
             ThrowException(ex.Message)
         End Try
-        ' TranStarted is overwritten on every call, so a failed begin also leaves it False.
-        TranStarted = Status
+        ' TranStarted is set only by a successful begin, so a failed begin leaves a pending
+        ' transaction marked.
+        If Status Then TranStarted = True
         Return Status
     End Function
     ''' <summary>
@@ -234,6 +235,7 @@ Partial Public Class ConClass
                 cn.Dispose()
                 Status = True
                 ConOpend = False
+                TranStarted = False
             Catch ex As Exception
                 ThrowException(ex.Message)
             End Try
@@ -271,15 +273,19 @@ Partial Public Class ConClass
     Public Shared Function CreateAccessConnection(ByVal Path As String, ByVal UserName As String, ByVal Password As String, ByVal DatabaseName As String) As Boolean
         Dim Connection_String As String = ""
         Connection_String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Path & ";Persist Security Info=False;Database Password=" & DatabaseName & ";User ID=" & UserName & ";Jet OLEDB:Database Password=" & Password & ""
-        ' If the name is already cached, the new settings are test-opened outside any Try, so a
-        ' failure here reaches the caller as an exception. On success every cached entry is
-        ' removed, not just this one, so CreateConnection then stores the new string.
+        ' If the name is already cached, the new settings are test-opened, and a failure returns
+        ' False. On success only this entry is removed, so CreateConnection then stores the new
+        ' string.
         If IsConnectionKeyExists(DatabaseName) Then
-            Dim Objcn As OleDb.OleDbConnection
-            Objcn = New OleDb.OleDbConnection(Connection_String)
-            Objcn.Open()
-            Objcn.Close()
-            ConString.Clear()
+            Try
+                Dim Objcn As OleDb.OleDbConnection
+                Objcn = New OleDb.OleDbConnection(Connection_String)
+                Objcn.Open()
+                Objcn.Close()
+                ConString.Remove(DatabaseName.ToUpper)
+            Catch ex As Exception
+                Return False
+            End Try
         End If
 
         ' For a name not cached before, CreateConnection does the test-open and the caching
@@ -562,10 +568,13 @@ Partial Public Class ConClass
         If ConOpened Then
             Try
                 Command.CommandTimeout = 0
-                ' Text mode with SchemaOnly returns column metadata without reading rows, and no
-                ' transaction is attached here.
+                ' Text mode with SchemaOnly returns column metadata without reading rows, and the
+                ' pending transaction, if any, is attached.
                 Command.CommandType = CommandType.Text
                 Command.Connection = cn
+                If TransactionStarted Then
+                    Command.Transaction = tran
+                End If
                 Dim dr As OleDb.OleDbDataReader = Command.ExecuteReader(CommandBehavior.SchemaOnly)
                 ' Each row of the schema table describes one result column. Nothing is returned
                 ' when the connection is closed or the read fails.
