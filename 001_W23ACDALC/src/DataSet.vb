@@ -54,13 +54,13 @@ Public Class ProductQuantitativeInfo_DALC
         sqlConn = New ConClass(str_DBCompComplete)
         result = False
         Try
+            ' The caller's object is linked before Open, so the Catch and Finally blocks
+            ' work on it even when opening fails.
+            objBrasatiaException = webexception
             If sqlConn.Open Then
 
                 If sqlConn.BeginTransaction Then
 
-                    ' The caller's object is linked only after the transaction has begun, so
-                    ' every message set below belongs to this batch.
-                    objBrasatiaException = webexception
 
                     Dim ProductQuantitativeInfo As w23ACEntity.ProductQuantitativeInfo
                     Dim idd As Integer
@@ -88,8 +88,8 @@ Public Class ProductQuantitativeInfo_DALC
                         Else
                             cmdToExec = New OleDb.OleDbCommand
                             ' GetUpdateQuery fills the command for the row whose key matches
-                            ' the entity's Id. When it returns False, the message is left as
-                            ' it was and the loop moves on to the next item.
+                            ' the entity's Id. When it returns False, the failure message is
+                            ' set and the loop stops.
                             If DatabaseSetup.GetUpdateQuery(ProductQuantitativeInfo, cmdToExec, tblProductQuantitativeInfoTollFree) Then
                                 ' A row count of zero means no row with that Id was changed,
                                 ' and this counts as a failure for the whole batch.
@@ -99,6 +99,9 @@ Public Class ProductQuantitativeInfo_DALC
                                     objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
                                     Exit For
                                 End If
+                            Else
+                                objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
+                                Exit For
                             End If
                         End If
 
@@ -116,6 +119,7 @@ Public Class ProductQuantitativeInfo_DALC
             ' message still set.
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 sqlConn.Commit()
+                result = True
             Else
                 Dim t As Boolean = sqlConn.RollBack()
                 result = False
@@ -198,11 +202,10 @@ Public Class ProductQuantitativeInfo_DALC
         sqlConn = New ConClass(str_DBCompComplete)
         result = False
         Try
+            objBrasatiaException = webexception
             If sqlConn.Open Then
 
                 If sqlConn.BeginTransaction Then
-
-                    objBrasatiaException = webexception
 
                     Dim ReconIndirectTax As w23ACEntity.ReconIndirectTax
                     Dim idd As Integer
@@ -227,6 +230,9 @@ Public Class ProductQuantitativeInfo_DALC
                                     objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
                                     Exit For
                                 End If
+                            Else
+                                objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
+                                Exit For
                             End If
                         End If
 
@@ -241,6 +247,7 @@ Public Class ProductQuantitativeInfo_DALC
             ' allows the commit.
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 sqlConn.Commit()
+                result = True
             Else
                 Dim t As Boolean = sqlConn.RollBack()
                 result = False
@@ -322,10 +329,10 @@ Public Class ProductRatioAnalysis_Dalc
         Dim result As Boolean = False
         sqlConn = New ConClass(str_DBCompComplete)
         Try
+            objBrasatiaException = webexception
             If sqlConn.Open Then
 
                 If sqlConn.BeginTransaction Then
-                    objBrasatiaException = webexception
                     Dim ProductRatioAnalysis As w23ACEntity.ProductRatioAnalysis
                     For Each ProductRatioAnalysis In alist_ProductRatioAnalysis
                         If ProductRatioAnalysis.ID = 0 Then
@@ -353,6 +360,9 @@ Public Class ProductRatioAnalysis_Dalc
                                     objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
                                     Exit For
                                 End If
+                            Else
+                                objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
+                                Exit For
                             End If
                         End If
 
@@ -372,6 +382,7 @@ Public Class ProductRatioAnalysis_Dalc
         Finally
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 Dim t As Boolean = sqlConn.Commit()
+                result = True
             Else
                 Dim t As Boolean = sqlConn.RollBack()
                 result = False
@@ -451,10 +462,10 @@ Public Class ReconcillationStatement_Dalc
         Dim result As Boolean = False
         sqlConn = New ConClass(str_DBCompComplete)
         Try
+            objBrasatiaException = webexception
             If sqlConn.Open Then
 
                 If sqlConn.BeginTransaction Then
-                    objBrasatiaException = webexception
 
                     Dim ReStatement As w23ACEntity.ReconcillationStatement
                     For Each ReStatement In alist_ReStatement
@@ -481,6 +492,9 @@ Public Class ReconcillationStatement_Dalc
                                     objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
                                     Exit For
                                 End If
+                            Else
+                                objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
+                                Exit For
                             End If
                         End If
                         ' This check ends the loop after a zero-row insert, which otherwise
@@ -497,6 +511,7 @@ Public Class ReconcillationStatement_Dalc
         Finally
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 Dim t As Boolean = sqlConn.Commit()
+                result = True
             Else
                 Dim t As Boolean = sqlConn.RollBack()
                 result = False
@@ -758,6 +773,7 @@ Public Class Reg_DALC
         Finally
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 Dim boolTemp As Boolean = sqlConn.Commit
+                result = True
             Else
                 result = False
                 Dim boolTemp As Boolean = sqlConn.RollBack
@@ -794,6 +810,7 @@ Public Class Reg_DALC
                             objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG
                         Else
                             objBrasatiaException.Message = MessageConstants.INSERT_FAILURE_MSG
+                            Exit For
                         End If
                     Next
                 End If
@@ -805,6 +822,7 @@ Public Class Reg_DALC
             ' list, and the connection is then closed on both paths.
             If objBrasatiaException.Message = MessageConstants.INSERT_SUCCESS_MSG Then
                 Dim boolTemp As Boolean = sqlConn.Commit
+                result = True
             Else
                 result = False
                 sqlConn.RollBack()
