@@ -59,17 +59,16 @@ Public Class DetailOfMaterial_Dalc : Implements IDisposable
 
 
         Try
+            ex = webexception
             If objcon.Open Then
                 If (objcon.BeginTransaction) Then
-                    ex = webexception
 
                     ' Each element must convert to DetailOfMaterial. A failed conversion throws,
                     ' and the Catch turns that into Failure and a rollback.
                     For Each ObjBalance In alist_DetailOfMaterial
                         TempStuff = True
-                        ' Inserting an item with ID 0 always ends the loop, so items after the
-                        ' first new one are not saved in this call. Example: for IDs 5, 0, 8, row
-                        ' 5 is updated, the new row is inserted, and 8 is left untouched.
+                        ' Items with ID 0 are inserted and the loop goes on to the next item;
+                        ' it stops only when a statement fails.
                         If ObjBalance.ID = 0 Then
 
                             ObjCmd = New OleDb.OleDbCommand
@@ -85,11 +84,10 @@ Public Class DetailOfMaterial_Dalc : Implements IDisposable
                                 ex.Message = "Failure"
                             End If
                             TempStuff = False
-                            Exit For
                         Else
                             ObjCmd = New OleDb.OleDbCommand
-                            ' When GetUpdateQuery returns False, Message is not set, so it keeps
-                            ' the previous item's value and the loop moves on.
+                            ' When GetUpdateQuery returns False, Message is set to Failure and
+                            ' the loop stops.
                             If DatabaseSetup.GetUpdateQuery(ObjBalance, ObjCmd, DatabaseSetup.DetailOfMaterial) Then
 
                                 ' An update that affects 0 rows stops the loop. Because all items
@@ -102,7 +100,8 @@ Public Class DetailOfMaterial_Dalc : Implements IDisposable
                                     TempStuff = False
                                     Exit For
                                 End If
-
+                            Else
+                                ex.Message = "Failure"
                             End If
                         End If
                         If (ex.Message = "Failure") Then
@@ -120,6 +119,7 @@ Public Class DetailOfMaterial_Dalc : Implements IDisposable
             ' the passed object already held.
             If ex.Message = "Success" Then
                 objcon.Commit()
+                status = True
             Else
                 objcon.RollBack()
                 status = False
