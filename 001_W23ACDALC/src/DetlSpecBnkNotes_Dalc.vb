@@ -62,8 +62,8 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
 
                     For Each ObjDetSplBankNotes In alist_DetlSpecBnkNotes
                         TempStuff = True
-                        ' Inserting a new item always ends the loop, so at most one new row is
-                        ' added per call and any later items are skipped.
+                        ' Items with ID 0 are inserted and the loop goes on to the next item;
+                        ' it stops only when a statement fails.
                         If ObjDetSplBankNotes.ID = 0 Then
 
                             ObjCmd = New OleDb.OleDbCommand
@@ -79,11 +79,10 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
                                 ex.Message = "Failure"
                             End If
                             TempStuff = False
-                            Exit For
                         Else
                             ObjCmd = New OleDb.OleDbCommand
-                            ' A False from GetUpdateQuery leaves Message unchanged and the loop
-                            ' continues to the next item.
+                            ' A False from GetUpdateQuery sets Message to Failure and the loop
+                            ' stops.
                             If DatabaseSetup.GetUpdateQuery(ObjDetSplBankNotes, ObjCmd, DatabaseSetup.DetlSpecBnkNotesTable) Then
 
                                 ' A zero-row update stops the loop, and the shared transaction's
@@ -95,7 +94,8 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
                                     TempStuff = False
                                     Exit For
                                 End If
-
+                            Else
+                                ex.Message = "Failure"
                             End If
                         End If
                         If (ex.Message = "Failure") Then
@@ -111,8 +111,9 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
         Finally
             ' For an empty list, commit or rollback depends on the Message the passed object
             ' already carried.
-            If ex.Message = "Success" Then
+            If ex IsNot Nothing AndAlso ex.Message = "Success" Then
                 objcon.Commit()
+                status = True
             Else
                 objcon.RollBack()
                 status = False
