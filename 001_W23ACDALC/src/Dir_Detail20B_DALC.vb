@@ -44,6 +44,7 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
         Dim bReturnValue As Boolean = False
         Dim Conn As New ConClass(strDBName)
 
+        wsException = Nothing
         Try
             If Conn.Open() Then
                 If Conn.BeginTransaction() Then
@@ -84,6 +85,9 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
                                     wsException.Message = "Failure"
                                     Exit For
                                 End If
+                            Else
+                                wsException.Message = "Failure"
+                                Exit For
                             End If
                         End If
                         If (wsException.Message = "Failure") Then
@@ -92,6 +96,7 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
                     Next
 
                     For Each objDirDetail20B In alist_DirDetail20B
+                        If alist_GenInfo.Count > 0 AndAlso wsException.Message = "Failure" Then Exit For
                         ' FlagN1 = 1 marks a detail for deletion. It removes every A20AC_DETD row
                         ' whose ID_GENM equals this object's ID; for example, ID 42 gives "Delete
                         ' * From A20AC_DETD WHERE ID_GENM=42". Deleting zero rows counts as
@@ -129,6 +134,9 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
                                     wsException.Message = "Failure"
                                     Exit For
                                 End If
+                            Else
+                                wsException.Message = "Failure"
+                                Exit For
                             End If
                         End If
                         ' The first "Failure" ends the detail loop, so the Message that Finally
@@ -142,11 +150,11 @@ Public Class Dir_Detail20B_DALC : Implements IDisposable
         Catch ex As Exception
             ' An exception from any command turns the outcome into "Failure", so the whole
             ' transaction is rolled back.
-            wsException.Message = "Failure"
+            If wsException IsNot Nothing Then wsException.Message = "Failure"
         Finally
             ' Only a last Message of "Success" commits. Otherwise every change made in this
             ' transaction is rolled back together.
-            If wsException.Message = "Success" Then
+            If wsException IsNot Nothing AndAlso wsException.Message = "Success" Then
                 Conn.Commit()
                 bReturnValue = True
             Else
