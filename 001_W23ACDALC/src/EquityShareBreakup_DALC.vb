@@ -41,9 +41,9 @@ Public Class EquityShareBreakup_DALC
         Dim objEquity As EquityShareBreakup
         Dim blnSuccess As Boolean = True
         Try
+            errBrasaTiaEx = webexception
             If objCon.Open = True Then
                 If (objCon.BeginTransaction) Then
-                    errBrasaTiaEx = webexception
                     ' An entity with ID 0 is built by GetInsertQuery, and any other ID by
                     ' GetUpdateQuery. All statements run in the one transaction opened above.
                     For Each objEquity In alist_Equity
@@ -58,13 +58,13 @@ Public Class EquityShareBreakup_DALC
                             End If
                         Else
                             objCommand = New OleDb.OleDbCommand
-                            ' When GetUpdateQuery returns False the item is skipped, and Message
-                            ' keeps whatever the previous item left in it.
+                            ' When GetUpdateQuery returns False the batch fails with M3.
                             If (GetUpdateQuery(objEquity, objCommand, DB_EquityShare)) Then
                                 If (objCon.ExecuteNonQuery(objCommand)) > 0 Then
                                     errBrasaTiaEx.Message = EnumErrorMessage.M4
                                 Else : errBrasaTiaEx.Message = EnumErrorMessage.M3 : Exit For
                                 End If
+                            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3 : Exit For
                             End If
                         End If
                         ' A zero-row insert sets M3 without leaving the loop, so this check stops
@@ -72,7 +72,9 @@ Public Class EquityShareBreakup_DALC
                         If (errBrasaTiaEx.Message = EnumErrorMessage.M3) Then : Exit For
                         End If
                     Next
+                Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
                 End If
+            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
             End If
         Catch ex As Exception
             errBrasaTiaEx.Message = EnumErrorMessage.M3
