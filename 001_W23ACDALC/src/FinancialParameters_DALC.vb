@@ -39,9 +39,9 @@ Public Class FinancialParameters_DALC
         Dim objFinaparameter As FinancialParameters
         Dim blnSuccess As Boolean = True
         Try
+            errBrasaTiaEx = webexception
             If (objCon.Open) Then
                 If (objCon.BeginTransaction()) Then
-                    errBrasaTiaEx = webexception
                     ' Entities are written in list order inside one transaction. ID 0 means
                     ' insert, and any other ID means update of that row.
                     For Each objFinaparameter In alist_FinParameter
@@ -66,7 +66,7 @@ Public Class FinancialParameters_DALC
                         Else
                             objCommand = New OleDb.OleDbCommand
                             ' If GetUpdateQuery returns False, nothing runs for this item and
-                            ' Message is left as the previous item set it.
+                            ' the batch fails with M3.
                             If (GetUpdateQuery(objFinaparameter, objCommand, DB_FinParams)) Then
                                 If (objCon.ExecuteNonQuery(objCommand)) > 0 Then
                                     errBrasaTiaEx.Message = EnumErrorMessage.M4
@@ -74,13 +74,20 @@ Public Class FinancialParameters_DALC
                                     errBrasaTiaEx.Message = EnumErrorMessage.M3
                                     Exit For
                                 End If
+                            Else
+                                errBrasaTiaEx.Message = EnumErrorMessage.M3
+                                Exit For
                             End If
                         End If
                         ' The first failed statement ends the loop with Message at M3, which
                         ' forces the rollback below.
                         If (errBrasaTiaEx.Message = EnumErrorMessage.M3) Then : Exit For : End If
                     Next
+                Else
+                    errBrasaTiaEx.Message = EnumErrorMessage.M3
                 End If
+            Else
+                errBrasaTiaEx.Message = EnumErrorMessage.M3
             End If
         Catch ex As Exception
             errBrasaTiaEx.Message = EnumErrorMessage.M3
