@@ -37,10 +37,10 @@ Public Class FinancialPostion_Dalc
         Dim objCon As New ConClass(strConString)
         Dim objFinaPosstion As FinacialPosition
         Dim blnSuccess As Boolean = True
+        errBrasaTiaEx = webexception
         Try
             If objCon.Open = True Then
                 If (objCon.BeginTransaction) Then
-                    errBrasaTiaEx = webexception
                     ' Positions are written in list order in one transaction. Id 0 goes through
                     ' GetInsertQuery, and any other Id through GetUpdateQuery.
                     For Each objFinaPosstion In alist_FinPostion
@@ -55,13 +55,13 @@ Public Class FinancialPostion_Dalc
                             End If
                         Else
                             objCommand = New OleDb.OleDbCommand
-                            ' When GetUpdateQuery returns False, the item is skipped and Message
-                            ' is unchanged.
+                            ' When GetUpdateQuery returns False, the batch fails with M3.
                             If (GetUpdateQuery(objFinaPosstion, objCommand, DB_Fin_Position)) Then
                                 If (objCon.ExecuteNonQuery(objCommand)) > 0 Then
                                     errBrasaTiaEx.Message = EnumErrorMessage.M4
                                 Else : errBrasaTiaEx.Message = EnumErrorMessage.M3 : Exit For
                                 End If
+                            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3 : Exit For
                             End If
                         End If
                         ' Stops the batch at the first failed statement so no later writes run
@@ -69,7 +69,9 @@ Public Class FinancialPostion_Dalc
                         If (errBrasaTiaEx.Message = EnumErrorMessage.M3) Then : Exit For
                         End If
                     Next
+                Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
                 End If
+            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
             End If
         Catch ex As Exception
             errBrasaTiaEx.Message = EnumErrorMessage.M3
