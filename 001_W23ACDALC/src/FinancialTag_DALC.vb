@@ -39,10 +39,10 @@ Public Class FinancialTag_DALC
         Dim objFinaTTag As TagData
         Dim blnSuccess As Boolean
         blnSuccess = True
+        errBrasaTiaEx = webexception
         Try
             If objCon.Open = True Then
                 If (objCon.BeginTransaction) Then
-                    errBrasaTiaEx = webexception
                     ' Tags are processed in list order in one transaction. FlagN1 selects delete
                     ' versus insert or update, and ID then selects insert versus update.
                     For Each objFinaTTag In alist_finTag
@@ -79,8 +79,8 @@ Public Class FinancialTag_DALC
                                 End If
                             Else
                                 objCommand = New OleDb.OleDbCommand
-                                ' If GetUpdateQuery returns False, nothing runs and Message keeps
-                                ' the previous item's value.
+                                ' If GetUpdateQuery returns False, nothing runs and the batch
+                                ' fails with M3.
                                 If (GetUpdateQuery(objFinaTTag, objCommand, DB_FinTag)) Then
                                     If (objCon.ExecuteNonQuery(objCommand)) > 0 Then
                                         errBrasaTiaEx.Message = EnumErrorMessage.M4
@@ -88,13 +88,18 @@ Public Class FinancialTag_DALC
                                         errBrasaTiaEx.Message = EnumErrorMessage.M3
                                         Exit For
                                     End If
+                                Else
+                                    errBrasaTiaEx.Message = EnumErrorMessage.M3
+                                    Exit For
                                 End If
                             End If
                         End If
                         If (errBrasaTiaEx.Message = EnumErrorMessage.M3) Then : Exit For
                         End If
                     Next
+                Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
                 End If
+            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
             End If
         Catch ex As Exception
             errBrasaTiaEx.Message = EnumErrorMessage.M3
@@ -133,11 +138,11 @@ Public Class FinancialTag_DALC
                     List_TabName.Add(DB_FinTag)
                 End If
                 objCommand.CommandType = CommandType.Text
-                ' Exceptions are swallowed, so a failure returns the empty DataSet created above.
+                ' Exceptions are passed on to the caller after the connection is closed.
                 objDataSet = objCon.GetDataSet(objCommand, List_WhereParam, List_TabName)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             objCon.Close()
             objCommand = Nothing
@@ -161,7 +166,7 @@ Public Class FinancialTag_DALC
                     ' fyear 30 gives FIN_TAG_LEVEL > -3, which any non-negative level meets.
                     objCommand.CommandText = "delete From TagData Where FIN_TAG_LEVEL = ? and FYear = " + fyear.ToString() + " AND FIN_TAG_LEVEL > " + (fyear - 33).ToString() + ""
                 Else
-                    objCommand.CommandText = "UPDATE  TagData Where FIN_TAG_LEVEL = ? AND FYear = " + fyear.ToString() + " AND FIN_TAG_LEVEL > " + (fyear - 33).ToString() + ""
+                    objCommand.CommandText = "delete From TagData Where FIN_TAG_LEVEL = ? AND FYear = " + fyear.ToString() + " AND FIN_TAG_LEVEL > " + (fyear - 33).ToString() + ""
                 End If
                 ' OLE DB binds "?" placeholders by position, not by name. This one value fills the
                 ' single "?" in the command text.
