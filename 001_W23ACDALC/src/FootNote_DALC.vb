@@ -65,13 +65,13 @@ Public Class FootNote_DALC
         Dim objcmd As OleDbCommand
         Dim objf_footnote_Info As FootNotes
         Dim blnFlg As Boolean = False
+        ' The caller's object is written through, so after the call the caller can
+        ' read "success" or "Failure" from its Message.
+        objEx = webexception
         Try
             If objConClass.Open Then
                 With objConClass
                     If .BeginTransaction Then
-                        ' The caller's object is written through, so after the call the caller can
-                        ' read "success" or "Failure" from its Message.
-                        objEx = webexception
                         Dim iTempCounter As Integer
                         Dim enum_footNote_Info As IEnumerator = alist_footNote.GetEnumerator
                         iTempCounter = 0
@@ -122,6 +122,9 @@ Public Class FootNote_DALC
                                             objEx.Message = "Failure"
                                             Exit While
                                         End If
+                                    Else
+                                        objEx.Message = "Failure"
+                                        Exit While
                                     End If
                                 End If
                             End If
@@ -144,6 +147,7 @@ Public Class FootNote_DALC
             If objEx.Message = "success" Then
                 Dim boolCommit As Boolean
                 boolCommit = objConClass.Commit
+                blnFlg = boolCommit
             Else
                 Dim boolRollBack As Boolean
                 boolRollBack = objConClass.RollBack
