@@ -59,7 +59,7 @@ Public Class Form17_DALC
         ' Saves one header and its detail rows in one transaction. The header is the first item of
         ' alist_Form17_2, and its ID chooses insert or update. The resulting ID is stamped into
         ' FlagN1 of each Form17 before that row is saved. Returns that header ID, or 0 when the
-        ' header step did not yield one.
+        ' header step did not yield one or a new header was rolled back.
         Dim objConClass As New ConClass(pCostr)
         Dim objCmd As OleDbCommand
         Dim objForm17 As Form17
@@ -68,6 +68,7 @@ Public Class Form17_DALC
         Dim ID As Integer
         Try
 
+            objEx = webexception
             If objConClass.Open Then
 
                 With objConClass
@@ -125,6 +126,8 @@ Public Class Form17_DALC
                                                     Else
                                                         objEx.Message = "Failure"
                                                     End If
+                                                Else
+                                                    objEx.Message = "Failure"
                                                 End If
 
                                             End If
@@ -184,6 +187,8 @@ Public Class Form17_DALC
                                                     Else
                                                         objEx.Message = "Failure"
                                                     End If
+                                                Else
+                                                    objEx.Message = "Failure"
                                                 End If
 
                                             End If
@@ -225,6 +230,7 @@ Public Class Form17_DALC
                 Dim boolRollBack As Boolean
                 boolRollBack = objConClass.RollBack
                 blnIsEmployeeExist = False
+                If objForm17_2 IsNot Nothing AndAlso objForm17_2.ID = 0 Then ID = 0
             End If
             Dim bln As Boolean
             ' Close runs after the commit or rollback on every path.
@@ -262,7 +268,7 @@ Public Class Form17_DALC
                         ' inside the same transaction.
                         objcmd.CommandType = CommandType.Text
                         objcmd.CommandText = "DELETE FROM tbl_Form17 WHERE FlagN1 =" & Id
-                        If objcon.ExecuteNonQuery(objcmd) = 0 Then
+                        If objcon.ExecuteNonQuery(objcmd) >= 0 Then
                             objEx.Message = "success"
                         End If
                     Else
@@ -278,7 +284,7 @@ Public Class Form17_DALC
             ' Commit happens only when the Message reads "success"; any other value rolls back
             ' both deletes.
             If objEx.Message = "success" Then
-                objcon.Commit()
+                boolFlag = objcon.Commit()
             Else
                 boolFlag = False
                 objcon.RollBack()
