@@ -72,8 +72,8 @@ Public Class Form18_DALC
     ''' Saves one header with its detail rows in a single transaction and returns the header ID. A
     ''' header ID of 0 means insert; any other ID means update. Each detail row is likewise inserted
     ''' when its ID is 0 and updated otherwise. Every detail gets FlagN1 set to the header ID before
-    ''' it is written. Callers must read webexception.Message to know whether the work was
-    ''' committed, because the ID is returned even after a rollback.
+    ''' it is written. webexception.Message tells whether the work was committed; a new header
+    ''' that was rolled back returns 0.
     ''' </summary>
     Public Function Insert(ByVal alist_Form18 As ArrayList, ByVal alist_Form18_2 As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Integer
         Dim ID As Integer
@@ -103,6 +103,7 @@ Public Class Form18_DALC
                                 ' it as their parent link.
                                 ID = DatabaseSetup.GetNewInsertedID(objCon, "Form18_2")
                                 If ID > 0 Then
+                                    objBrasatiaException.Message = "SUCCESS"
                                     Do While enuml.MoveNext()
                                         Dim objCBETrans As Form18 = enuml.Current
                                         If objCBETrans.ID = 0 Then
@@ -136,6 +137,9 @@ Public Class Form18_DALC
                                                     objBrasatiaException.Message = "NOTINSERTED"
                                                     Exit Do
                                                 End If
+                                            Else
+                                                objBrasatiaException.Message = "NOTINSERTED"
+                                                Exit Do
                                             End If
                                         End If
                                         ' Any write that set NOTINSERTED ends the loop here, so no
@@ -165,6 +169,7 @@ Public Class Form18_DALC
                                 ' keep the same FlagN1 link.
                                 ID = objCBE.ID
                                 If ID > 0 Then
+                                    objBrasatiaException.Message = "SUCCESS"
                                     Do While enuml.MoveNext()
                                         Dim objCBETrans As Form18 = enuml.Current
                                         If objCBETrans.ID = 0 Then
@@ -193,6 +198,9 @@ Public Class Form18_DALC
                                                     objBrasatiaException.Message = "NOTINSERTED"
                                                     Exit Do
                                                 End If
+                                            Else
+                                                objBrasatiaException.Message = "NOTINSERTED"
+                                                Exit Do
                                             End If
                                         End If
                                         If Not objBrasatiaException.Message = "NOTINSERTED" Then
@@ -227,12 +235,13 @@ Public Class Form18_DALC
             Else
                 objCon.RollBack()
                 IsSuccess = False
+                If ID > 0 AndAlso CType(alist_Form18_2(0), Form18_2).ID = 0 Then ID = 0
             End If
             objCon.Close()
             objCon = Nothing
         End Try
-        ' ID keeps the header key assigned above whether or not the transaction committed. It
-        ' stays 0 only if no header key was obtained.
+        ' ID keeps the header key assigned above, except for a new header that was rolled back.
+        ' It stays 0 if no header key was obtained.
         Return ID
     End Function
 
@@ -259,9 +268,9 @@ Public Class Form18_DALC
                         ' The same command object is reused; only its text changes for the detail
                         ' delete.
                         cmd.CommandText = "Delete From Form18 where FlagN1 = " & Id
-                        ' SUCCESS is set only when both deletes affect rows. A header that has no
-                        ' detail rows therefore does not reach SUCCESS through this path.
-                        If objCon.ExecuteNonQuery(cmd) > 0 Then
+                        ' SUCCESS is set once the header delete affected rows and the detail delete
+                        ' ran, even when the header has no detail rows.
+                        If objCon.ExecuteNonQuery(cmd) >= 0 Then
                             objBrasatiaException.Message = "SUCCESS"
                         End If
                     Else
