@@ -286,8 +286,8 @@ Public Class Form1_DALC
 
                                                                 Else
                                                                     m_WebException.Message = ER_RES_SYS_ERROR
-                                                                    ' Leaves only the director loop. Control returns to
-                                                                    ' the promoter loop and its next item.
+                                                                    ' Leaves the director loop; the check after it then
+                                                                    ' leaves the promoter loop too.
                                                                     Exit While
                                                                 End If
                                                             End If
@@ -300,9 +300,15 @@ Public Class Form1_DALC
                                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                                     Exit While
                                                                 End If
+                                                            Else
+                                                                m_WebException.Message = ER_RES_SYS_ERROR
+                                                                Exit While
                                                             End If
                                                         End If
                                                     End While
+                                                    If m_WebException.Message = ER_RES_SYS_ERROR Then
+                                                        Exit While
+                                                    End If
                                                 Else
                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                     Exit While
@@ -339,9 +345,15 @@ Public Class Form1_DALC
                                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                                     Exit While
                                                                 End If
+                                                            Else
+                                                                m_WebException.Message = ER_RES_SYS_ERROR
+                                                                Exit While
                                                             End If
                                                         End If
                                                     End While
+                                                    If m_WebException.Message = ER_RES_SYS_ERROR Then
+                                                        Exit While
+                                                    End If
                                                 Else
                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                     Exit While
@@ -425,7 +437,7 @@ Public Class Form1_DALC
                                                 If cnt.ExecuteNonQuery(cmdToExecute) Then
 
                                                 Else
-                                                    m_WebException.Message = ER_RES_SUCCESS
+                                                    m_WebException.Message = ER_RES_SYS_ERROR
                                                     Exit While
                                                 End If
                                             Else
@@ -439,7 +451,7 @@ Public Class Form1_DALC
                                                 If cnt.ExecuteNonQuery(cmdToExecute) Then
 
                                                 Else
-                                                    m_WebException.Message = ER_RES_SUCCESS
+                                                    m_WebException.Message = ER_RES_SYS_ERROR
                                                     Exit While
                                                 End If
                                             Else
@@ -497,9 +509,15 @@ Public Class Form1_DALC
                                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                                     Exit While
                                                                 End If
+                                                            Else
+                                                                m_WebException.Message = ER_RES_SYS_ERROR
+                                                                Exit While
                                                             End If
                                                         End If
                                                     End While
+                                                    If m_WebException.Message = ER_RES_SYS_ERROR Then
+                                                        Exit While
+                                                    End If
 
 
                                                 Else
@@ -538,9 +556,15 @@ Public Class Form1_DALC
                                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                                     Exit While
                                                                 End If
+                                                            Else
+                                                                m_WebException.Message = ER_RES_SYS_ERROR
+                                                                Exit While
                                                             End If
                                                         End If
                                                     End While
+                                                    If m_WebException.Message = ER_RES_SYS_ERROR Then
+                                                        Exit While
+                                                    End If
                                                 Else
                                                     m_WebException.Message = ER_RES_SYS_ERROR
                                                     Exit While
