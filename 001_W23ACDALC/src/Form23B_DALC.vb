@@ -61,6 +61,7 @@ Public Class Form23B_DALC
         Dim cmd As OleDbCommand
         ' Starts as True; only the rollback branch in Finally sets it to False.
         Insert = True
+        _BrasatiaException = webexception
         Try
             If cn.Open() = True Then
 
@@ -87,8 +88,7 @@ Public Class Form23B_DALC
                             'ELSE THE UPDATE THE RECORD
                         Else
                             cmd = New OleDbCommand()
-                            ' A False from GetUpdateQuery leaves Message as it was, and the loop
-                            ' moves on to the next item.
+                            ' A False from GetUpdateQuery sets StrError and ends the loop.
                             If GetUpdateQuery(obj_genInfo, cmd, DBTbl_Form10B) = True Then
                                 If cn.ExecuteNonQuery(cmd) > 0 Then
                                     _BrasatiaException.Message = ModuleMessage.CommitWithMsg
@@ -96,6 +96,9 @@ Public Class Form23B_DALC
                                     _BrasatiaException.Message = ModuleMessage.StrError
                                     Exit For
                                 End If
+                            Else
+                                _BrasatiaException.Message = ModuleMessage.StrError
+                                Exit For
                             End If
                         End If
 
@@ -103,7 +106,11 @@ Public Class Form23B_DALC
                             Exit For
                         End If
                     Next
+                Else
+                    _BrasatiaException.Message = ModuleMessage.StrError
                 End If
+            Else
+                _BrasatiaException.Message = ModuleMessage.StrError
             End If
         Catch ex As Exception 'exception
             ' Any exception, including one raised while building or running a command, is turned
@@ -190,7 +197,7 @@ Public Class Form23B_DALC
                 ' index pairing intact.
                 lstTbl.Add("gentbl1")
 
-                lstCol.Add("select tbl1_tbl2_tbl3.*, gentbl1.ID gentbl1_ID, gentbl1.GCC_ULB Gentbl1_GCC_ULB From gentbl1,tbl1_tbl2,tbl1_tbl2_tbl3 Where gentbl1.FlagN3 = " & FYear)
+                lstCol.Add("select tbl1_tbl2_tbl3.*, gentbl1.ID gentbl1_ID, gentbl1.GCC_ULB Gentbl1_GCC_ULB From gentbl1,tbl1_tbl2,tbl1_tbl2_tbl3 Where gentbl1.FlagN3 = " & FYear & " and gentbl1.ID = tbl1_tbl2.Parant_ID and tbl1_tbl2.ID = tbl1_tbl2_tbl3.Parent_ID ")
                 cnt = lstTbl.Add(DBTbl_Form10B)
 
                 cnt = lstCol.Add("gentbl1.Fin_Year")
