@@ -67,6 +67,7 @@ Public Class Form2_DALC
 
 
         Try
+            _BrasatiaException = webexception 'set the exception.
             If cn.Open() = True Then
                 If cn.BeginTransaction() = True Then
                     _BrasatiaException = webexception 'set the exception.
@@ -150,10 +151,11 @@ Public Class Form2_DALC
                                                     ' loops; those children take the tbl2 ID as FlagN1,
                                                     ' not this one.
                                                     Dim New_changes_tbl2 As Integer = DatabaseSetup.GetNewInsertedID(cn, DBTbl_Form2)
+                                                    _BrasatiaException.Message = ModuleMessage.CommitWithMsg
                                                     If New_changes_tbl2 > 0 Then
 
                                                         'now insert the cash
-                                                        While enumForm2_Cash.MoveNext
+                                                        While _BrasatiaException.Message <> ModuleMessage.StrError AndAlso enumForm2_Cash.MoveNext
                                                             obj_Form2_Cash = enumForm2_Cash.Current
                                                             obj_Form2_Cash.FlagN1 = new_changesTbl2
                                                             cmd = New OleDbCommand
@@ -168,7 +170,7 @@ Public Class Form2_DALC
                                                             End If
                                                         End While
                                                         'now insert the non-cash
-                                                        While enumForm2_NonCash.MoveNext
+                                                        While _BrasatiaException.Message <> ModuleMessage.StrError AndAlso enumForm2_NonCash.MoveNext
                                                             obj_Form2_NonCash = enumForm2_NonCash.Current
                                                             obj_Form2_NonCash.FlagN1 = new_changesTbl2
                                                             cmd = New OleDbCommand
@@ -183,7 +185,7 @@ Public Class Form2_DALC
                                                             End If
                                                         End While
                                                     End If
-                                                    _BrasatiaException.Message = ModuleMessage.CommitWithMsg
+                                                    If _BrasatiaException.Message <> ModuleMessage.StrError Then _BrasatiaException.Message = ModuleMessage.CommitWithMsg
 
 
                                                 Else    'if  do not execute the query
@@ -246,8 +248,9 @@ Public Class Form2_DALC
                                             cmd = New OleDbCommand
                                             If GetUpdateQuery(obj_Form2, cmd, DBTbl_Form2) = True Then
                                                 If cn.ExecuteNonQuery(cmd) > 0 Then
+                                                    _BrasatiaException.Message = ModuleMessage.CommitWithMsg
                                                     '''insert of cash
-                                                    While enumForm2_Cash.MoveNext
+                                                    While _BrasatiaException.Message <> ModuleMessage.StrError AndAlso enumForm2_Cash.MoveNext
                                                         obj_Form2_Cash = enumForm2_Cash.Current
                                                         obj_Form2_Cash.FlagN1 = new_changesTbl2
                                                         ' A cash item with ID 0 is inserted; any other cash
@@ -278,7 +281,7 @@ Public Class Form2_DALC
                                                         End If
                                                     End While
                                                     '''insert of non-cash
-                                                    While enumForm2_NonCash.MoveNext
+                                                    While _BrasatiaException.Message <> ModuleMessage.StrError AndAlso enumForm2_NonCash.MoveNext
                                                         obj_Form2_NonCash = enumForm2_NonCash.Current
                                                         obj_Form2_NonCash.FlagN1 = new_changesTbl2
                                                         ' Non-cash items follow the same rule: ID 0 is
@@ -309,7 +312,7 @@ Public Class Form2_DALC
                                                         End If
                                                     End While
 
-                                                    _BrasatiaException.Message = ModuleMessage.CommitWithMsg
+                                                    If _BrasatiaException.Message <> ModuleMessage.StrError Then _BrasatiaException.Message = ModuleMessage.CommitWithMsg
                                                 Else    'if  do not execute the query
                                                     ' The Form2 update affected no rows, so the loop
                                                     ' ends and Finally rolls back every write made in
@@ -317,6 +320,9 @@ Public Class Form2_DALC
                                                     _BrasatiaException.Message = ModuleMessage.StrError
                                                     Exit While
                                                 End If
+                                            Else
+                                                _BrasatiaException.Message = ModuleMessage.StrError
+                                                Exit While
                                             End If
 
                                         End If
@@ -336,6 +342,8 @@ Public Class Form2_DALC
                         End If
 
                     End If 'next if the ID of tbl2 >0 THEN
+                Else
+                    _BrasatiaException.Message = ModuleMessage.StrError
                 End If
             Else
                 ' A connection that won't open is handled like any other failure: rollback and a
@@ -573,7 +581,7 @@ Public Class Form2_DALC
                             If cn.ExecuteNonQuery(cmd) > 0 Then
                                 cmd.CommandType = CommandType.Text
                                 cmd.CommandText = "DELETE * FROM " & DBTbl_Form2_NonCash & " WHERE " & "FlagN1 = " & id
-                                If cn.ExecuteNonQuery(cmd) = 0 Then
+                                If cn.ExecuteNonQuery(cmd) >= 0 Then
                                     _BrasatiaException.Message = ModuleMessage.CommitWithMsg
                                 End If
                             Else
