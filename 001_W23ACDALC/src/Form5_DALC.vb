@@ -60,6 +60,7 @@ Public Class Form5_DALC
         Dim insertStatus As Boolean = True
         Dim j_ID As Integer
         Try
+            gwebexception = webexception
             If (com.Open()) Then
 
                 If com.BeginTransaction() Then
@@ -86,6 +87,7 @@ Public Class Form5_DALC
                                 ' is linked through that number.
                                 i_ID = GetNewInsertedID(com, TBL_FORM5_2)
                                 If i_ID > 0 Then
+                                    gwebexception.Message = RECORD_INSERTED
 
                                     ' The loop stops at the first detail row whose command cannot
                                     ' be built or affects no rows, leaving the failed message as
@@ -122,6 +124,9 @@ Public Class Form5_DALC
                                                     gwebexception.Message = RECORD_INSERT_FAILED
                                                     Exit While
                                                 End If
+                                            Else
+                                                gwebexception.Message = RECORD_INSERT_FAILED
+                                                Exit While
                                             End If
                                         End If
                                         ' This covers an insert that ran but affected no rows,
@@ -148,6 +153,7 @@ Public Class Form5_DALC
                                 ' detail rows; no new ID is read back.
                                 i_ID = CInt(objEntBL2.ID)
                                 If i_ID > 0 Then
+                                    gwebexception.Message = RECORD_INSERTED
 
                                     While objEnum.MoveNext
                                         objEntBL1 = objEnum.Current
@@ -178,6 +184,9 @@ Public Class Form5_DALC
                                                     gwebexception.Message = RECORD_INSERT_FAILED
                                                     Exit While
                                                 End If
+                                            Else
+                                                gwebexception.Message = RECORD_INSERT_FAILED
+                                                Exit While
                                             End If
                                         End If
                                         If (gwebexception.Message = RECORD_INSERT_FAILED) Then Exit While
@@ -203,27 +212,28 @@ Public Class Form5_DALC
             gwebexception.Message = RECORD_INSERT_FAILED
         Finally
             ' Commit happens only when the final message equals RECORD_INSERTED. If alist_Form5 is
-            ' empty, no branch writes Message, so the outcome depends on the value the caller
-            ' passed in.
+            ' empty, the value set after the parent was saved stands.
             If gwebexception.Message = RECORD_INSERTED Then
                 com.Commit()
             Else
                 com.RollBack()
                 insertStatus = False
+                If objEntBL2 IsNot Nothing AndAlso objEntBL2.ID = 0 Then i_ID = 0
             End If
 
             com.Close()
             com = Nothing
         End Try
 
-        ' The ID is returned whether the transaction was committed or rolled back.
+        ' The ID is returned whether the transaction was committed or rolled back, except that a
+        ' new parent that was rolled back returns 0.
         Return i_ID
     End Function
 
 
     ''' <summary>
-    ''' Builds one table-direct request and hands it to ConClass.GetDataset. Open failures and
-    ''' exceptions are swallowed, so the caller gets an empty DataSet instead of an error.
+    ''' Builds one table-direct request and hands it to ConClass.GetDataset. An open failure
+    ''' gives the caller an empty DataSet; exceptions are passed on to the caller.
     ''' </summary>
     Public Function GetData(ByVal FYear As Integer) As DataSet
         Dim cmd As OleDbCommand
@@ -248,6 +258,7 @@ Public Class Form5_DALC
 
             End If
         Catch ex As Exception
+            Throw
 
         Finally
             com.Close()
@@ -285,6 +296,7 @@ Public Class Form5_DALC
 
             End If
         Catch ex As Exception
+            Throw
 
         Finally
             com.Close()
@@ -331,6 +343,7 @@ Public Class Form5_DALC
 
             End If
         Catch ex As Exception
+            Throw
 
         Finally
             com.Close()
@@ -361,6 +374,7 @@ Public Class Form5_DALC
                 End If
             End If
         Catch ex As Exception
+            Throw
 
         Finally
             com.Close()
@@ -387,10 +401,9 @@ Public Class Form5_DALC
                     cmd.CommandType = CommandType.Text
 
                     cmd.CommandText = "Delete from " & TBL_FORM5 & " where ParentForm=" & id
-                    ' The parent delete runs only if at least one detail row was removed. A parent
-                    ' with no detail rows is therefore left in place, and Message keeps whatever
-                    ' value the caller supplied.
-                    If com.ExecuteNonQuery(cmd) > 0 Then
+                    ' The parent delete runs once the detail delete has run, including when the
+                    ' parent has no detail rows to remove.
+                    If com.ExecuteNonQuery(cmd) >= 0 Then
 
                         cmd.CommandType = CommandType.Text
                         ' The same command object is reused, with only its text replaced before
@@ -412,7 +425,7 @@ Public Class Form5_DALC
             ' Both deletes are kept only when the final message is RECORD_DELETED; every other
             ' outcome rolls back.
             If gwebexception.Message = RECORD_DELETED Then
-                com.Commit()
+                retVal = com.Commit()
             Else
                 retVal = False
                 com.RollBack()
@@ -422,8 +435,8 @@ Public Class Form5_DALC
             cmd = Nothing
             com = Nothing
         End Try
-        ' retVal is never set to True in any branch, so callers must read the message on
-        ' webexception to learn the result.
+        ' retVal is True only when both deletes were committed; the message on webexception
+        ' also carries the result.
         Return retVal
     End Function
 End Class
