@@ -36,6 +36,9 @@ Public Class Form8_DALC
     Public Sub New(ByVal CompID As Integer)
         Dim isOK As Boolean
         isOK = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "W23ACAccess", DatabaseSetup.DBCompPwd, DatabaseSetup.DBComp & CompID & ".mdb")
+        If Not isOK Then
+            Throw New InvalidOperationException("The company database connection could not be created.")
+        End If
         ' The same file name given to CreateAccessConnection above is what every later ConClass in
         ' this class receives.
         connectionString = DatabaseSetup.DBComp & CompID & ".mdb"
@@ -109,6 +112,7 @@ Public Class Form8_DALC
                                 ' A zero ID skips all child rows without setting Message, so the
                                 ' Finally block decides on the caller's original Message.
                                 If tbl_2ID > 0 Then
+                                    webexception.Message = "Success"
                                     While enumerator.MoveNext
                                         frm8 = CType(enumerator.Current, Form8)
                                         If frm8.ID = 0 Then
@@ -140,8 +144,7 @@ Public Class Form8_DALC
 
                                             ' Rows with a nonzero ID are updated through the same
                                             ' Frm8_insert key. If GetUpdateQuery returns False,
-                                            ' the row is skipped and Message keeps its earlier
-                                            ' value.
+                                            ' Message becomes "Fail" and the loop stops.
                                             If DatabaseSetup.GetUpdateQuery(frm8, oleCmd, repository.CommandString.Frm8_insert) Then
                                                 If accessCon.ExecuteNonQuery(oleCmd) > 0 Then
                                                     webexception.Message = "Success"
@@ -149,6 +152,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
 
@@ -165,7 +171,7 @@ Public Class Form8_DALC
                                     ' reads them back with MASTERID equal to that ID.
                                     Dim enumerator1 As IEnumerator
                                     enumerator1 = alist_Tbl_Rank.GetEnumerator
-                                    While enumerator1.MoveNext
+                                    While webexception.Message <> "Fail" AndAlso enumerator1.MoveNext
                                         Tbl_RK = CType(enumerator1.Current, Tbl_Rank)
                                         If Tbl_RK.Id = 0 Then
                                             oleCmd = New OleDbCommand
@@ -186,7 +192,7 @@ Public Class Form8_DALC
                                             Tbl_RK.MasterId = tbl_2ID
 
                                             ' As with Form8 rows, updates reuse the Tbl_Rk_insert
-                                            ' key, and a False from GetUpdateQuery skips the row.
+                                            ' key, and a False from GetUpdateQuery stops with "Fail".
                                             If DatabaseSetup.GetUpdateQuery(Tbl_RK, oleCmd, repository.CommandString.Tbl_Rk_insert) Then
                                                 If accessCon.ExecuteNonQuery(oleCmd) > 0 Then
                                                     webexception.Message = "Success"
@@ -194,6 +200,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
                                         ' Stops the rank loop at the first failed write.
@@ -207,7 +216,7 @@ Public Class Form8_DALC
                                     ' rather than by master.
                                     Dim enumerator2 As IEnumerator
                                     enumerator2 = alist_Tbl_docCompany.GetEnumerator
-                                    While enumerator2.MoveNext
+                                    While webexception.Message <> "Fail" AndAlso enumerator2.MoveNext
                                         tbl_docc = CType(enumerator2.Current, Tbl_docCompany)
                                         If tbl_docc.Id = 0 Then
                                             oleCmd = New OleDbCommand
@@ -228,7 +237,7 @@ Public Class Form8_DALC
                                             tbl_docc.MasterId = tbl_2ID
 
                                             ' Updates reuse the Tbl_Doc_insert key; a False from
-                                            ' GetUpdateQuery skips the row.
+                                            ' GetUpdateQuery stops with "Fail".
                                             If DatabaseSetup.GetUpdateQuery(tbl_docc, oleCmd, repository.CommandString.Tbl_Doc_insert) Then
                                                 If accessCon.ExecuteNonQuery(oleCmd) > 0 Then
                                                     webexception.Message = "Success"
@@ -236,6 +245,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
                                         If webexception.Message = "Fail" Then
@@ -269,6 +281,7 @@ Public Class Form8_DALC
                                     ' This walk repeats the child writes of the insert branch,
                                     ' with the same insert-or-update choice and stop-on-fail
                                     ' checks.
+                                    webexception.Message = "Success"
                                     While enumerator.MoveNext
                                         frm8 = CType(enumerator.Current, Form8)
                                         If frm8.ID = 0 Then
@@ -296,6 +309,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
                                         If webexception.Message = "Fail" Then
@@ -305,7 +321,7 @@ Public Class Form8_DALC
 
                                     Dim enumerator1 As IEnumerator
                                     enumerator1 = alist_Tbl_Rank.GetEnumerator
-                                    While enumerator1.MoveNext
+                                    While webexception.Message <> "Fail" AndAlso enumerator1.MoveNext
                                         Tbl_RK = CType(enumerator1.Current, Tbl_Rank)
                                         If Tbl_RK.Id = 0 Then
                                             oleCmd = New OleDbCommand
@@ -332,6 +348,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
                                         If webexception.Message = "Fail" Then
@@ -341,7 +360,7 @@ Public Class Form8_DALC
 
                                     Dim enumerator2 As IEnumerator
                                     enumerator2 = alist_Tbl_docCompany.GetEnumerator
-                                    While enumerator2.MoveNext
+                                    While webexception.Message <> "Fail" AndAlso enumerator2.MoveNext
                                         tbl_docc = CType(enumerator2.Current, Tbl_docCompany)
                                         If tbl_docc.Id = 0 Then
                                             oleCmd = New OleDbCommand
@@ -368,6 +387,9 @@ Public Class Form8_DALC
                                                     webexception.Message = "Fail"
                                                     Exit While
                                                 End If
+                                            Else
+                                                webexception.Message = "Fail"
+                                                Exit While
                                             End If
                                         End If
                                         If webexception.Message = "Fail" Then
@@ -559,7 +581,7 @@ Public Class Form8_DALC
 #Region "Delete Methods:---"
     ''' <summary>
     ''' Deletes a master and its Form8 rows in one transaction: first the Form8 rows whose FLAGN1
-    ''' equals id, then the Tbl_2 row with that ID. Rank and document rows of the master are not
+    ''' equals id, then the Form8_2 row with that ID. Rank and document rows of the master are not
     ''' touched here; DeleteRank and Deletedocument remove those.
     ''' </summary>
     Public Function DeleteRec(ByVal id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
@@ -574,14 +596,13 @@ Public Class Form8_DALC
                 If accessCon.BeginTransaction Then
                     oleCmd = New OleDbCommand
                     oleCmd.CommandType = CommandType.Text
-                    oleCmd.CommandText = "Delete from Tbl_Form8 where FLAGN1=" & id
-                    ' The master delete runs only when at least one Form8 row was removed. For a
-                    ' master with no Form8 rows, Message stays as the caller passed it, and the
-                    ' Finally block decides on that value.
-                    If accessCon.ExecuteNonQuery(oleCmd) > 0 Then
+                    oleCmd.CommandText = "Delete from " & repository.CommandString.Frm8_tblname & " where FLAGN1=" & id
+                    ' The master delete runs after the Form8 delete, whether or not any Form8
+                    ' row was removed.
+                    If accessCon.ExecuteNonQuery(oleCmd) >= 0 Then
                         ' The same command object is reused with new text after the first delete.
                         oleCmd.CommandType = CommandType.Text
-                        oleCmd.CommandText = "Delete from Tbl_2 where ID=" & id
+                        oleCmd.CommandText = "Delete from " & repository.CommandString.reg23ac2_tblname & " where ID=" & id
                         If accessCon.ExecuteNonQuery(oleCmd) > 0 Then
                             webexception.Message = "Success"
                         Else
@@ -589,6 +610,8 @@ Public Class Form8_DALC
                             ' rolls the Form8 deletion back too.
                             webexception.Message = "Fail"
                         End If
+                    Else
+                        webexception.Message = "Fail"
                     End If
                 Else
                     webexception.Message = "Fail"
@@ -602,16 +625,16 @@ Public Class Form8_DALC
             ' Commits only when Message is exactly "Success"; any other value rolls back both
             ' deletes.
             If webexception.Message = "Success" Then
-                accessCon.Commit()
+                isupdate = accessCon.Commit()
             Else
-                isupdate = accessCon.RollBack
+                accessCon.RollBack()
             End If
             accessCon.Close()
             oleCmd = Nothing
             accessCon = Nothing
         End Try
-        ' isupdate is set only from RollBack, so a committed delete returns False and a
-        ' rolled-back one returns RollBack's result. webexception.Message carries the outcome.
+        ' isupdate is set only from Commit, so a committed delete returns Commit's result and a
+        ' rolled-back one returns False. webexception.Message carries the outcome.
         Return isupdate
     End Function
 
@@ -648,15 +671,15 @@ Public Class Form8_DALC
         Finally
             ' As in DeleteRec, only the exact text "Success" commits.
             If webexception.Message = "Success" Then
-                success = accessCon.Commit()
+                isupdate = accessCon.Commit()
             Else
-                isupdate = accessCon.RollBack
+                success = accessCon.RollBack
             End If
             success = accessCon.Close()
             oleCmd = Nothing
             accessCon = Nothing
         End Try
-        ' Returns False after a commit, and RollBack's result after a rollback.
+        ' Returns Commit's result after a commit, and False after a rollback.
         Return isupdate
     End Function
     ''' <summary>
@@ -692,9 +715,9 @@ Public Class Form8_DALC
             overRiddenexception.Message = ex.Message
         Finally
             If webexception.Message = "Success" Then
-                success = accessCon.Commit()
+                isupdate = accessCon.Commit()
             Else
-                isupdate = accessCon.RollBack
+                success = accessCon.RollBack
             End If
             success = accessCon.Close()
             oleCmd = Nothing
