@@ -74,6 +74,8 @@ Public Class FormGNL2_DALC
         Dim ID_tbl2 As Integer
         Dim TransactionID As Boolean = True
         Try
+            Me.webexception = webexception
+            Me.webexception.Message = "RollBack"
             If Con.Open Then
                 If Con.BeginTransaction Then
 
@@ -100,6 +102,7 @@ Public Class FormGNL2_DALC
                                 ' Rows are written only when a positive header ID came back,
                                 ' because each row is tied to the header through FlagN1.
                                 If ID_tbl2 > 0 Then
+                                    Me.webexception.Message = "Commit"
                                     'While loop to Insert, Update
                                     While EnumDir.MoveNext
                                         objFormGNL2 = CType(EnumDir.Current, FormGNL2)
@@ -159,6 +162,7 @@ Public Class FormGNL2_DALC
                             If Con.ExecuteNonQuery(IniComm) > 0 Then
                                 ID_tbl2 = objFormGNL2_2.ID
                                 If ID_tbl2 > 0 Then
+                                    Me.webexception.Message = "Commit"
                                     'While loop to Insert, Update
                                     While EnumDir.MoveNext
                                         objFormGNL2 = CType(EnumDir.Current, FormGNL2)
@@ -422,10 +426,9 @@ Public Class FormGNL2_DALC
                     If Con.ExecuteNonQuery(IniComm) > 0 Then
                         IniComm.CommandType = CommandType.Text
                         IniComm.CommandText = "DELETE * FROM Tbl_FormGNL2 WHERE N1 = " & id
-                        ' A header with no rows gives 0 affected rows, which also rolls back
-                        ' the header delete. For example, header 12 with no rows is rolled
-                        ' back and the method returns False.
-                        If Con.ExecuteNonQuery(IniComm) > 0 Then
+                        ' A header with no rows gives 0 affected rows, and the header delete
+                        ' is still committed.
+                        If Con.ExecuteNonQuery(IniComm) >= 0 Then
                             'Commit
                             Me.webexception.Message = "Commit"
                         Else
