@@ -145,7 +145,8 @@ Public Class FormGNL3_DALC
                                                     iFormGNL3ID = GetNewInsertedID(Con, "W23AC_Form3")
                                                     If iFormGNL3ID > 0 Then
                                                         'Start for Detail GNL3
-                                                        While dsfrmGNL3_KMP.MoveNext
+                                                        objBrasatiaException.Message = msgSaved
+                                                        While objBrasatiaException.Message = msgSaved AndAlso dsfrmGNL3_KMP.MoveNext
                                                             ' Every KMP row on this path is inserted as a new
                                                             ' row, whatever its ID.
                                                             BaseClsFormGNL3_KMP = CType(dsfrmGNL3_KMP.Current, W23ACEntity.FormGNL3_KMPDetails)
@@ -163,7 +164,6 @@ Public Class FormGNL3_DALC
                                                                 objBrasatiaException.Message = msgNotSaved
                                                             End If
                                                         End While
-                                                        objBrasatiaException.Message = msgSaved
                                                     Else
                                                         objBrasatiaException.Message = msgNotSaved
                                                     End If
@@ -210,20 +210,20 @@ Public Class FormGNL3_DALC
                                         'Start again
                                         BaseClsFormGNL3 = CType(dsfrmGNL3.Current, W23ACEntity.FormGNL3)
                                         BaseClsFormGNL3.FlagN1 = iFormGNL3ID
-                                        ' Only entries that already have an ID are updated here.
-                                        ' Entries with ID 0 are neither inserted nor counted as
-                                        ' failures on this path.
-                                        If BaseClsFormGNL3.ID > 0 Then
+                                        ' Entries that already have an ID are updated here, and
+                                        ' entries with ID 0 are inserted.
+                                        If BaseClsFormGNL3.ID >= 0 Then
                                             BaseClsFormGNL3.FlagN1 = iFormGNL3ID
                                             Cmd = New OleDb.OleDbCommand
-                                            If GetUpdateQuery(BaseClsFormGNL3, Cmd, "W23AC_Form3") = True Then
+                                            If If(BaseClsFormGNL3.ID > 0, GetUpdateQuery(BaseClsFormGNL3, Cmd, "W23AC_Form3"), GetInsertQuery(BaseClsFormGNL3, Cmd, "W23AC_Form3")) = True Then
                                                 Dim intResultqueary As Double
                                                 intResultqueary = Con.ExecuteNonQuery(Cmd)
                                                 If intResultqueary > 0 Then
                                                     ' KMP rows on this path follow their own ID: 0 means
                                                     ' insert a new row, and any other value means update
                                                     ' the existing one.
-                                                    While dsfrmGNL3_KMP.MoveNext
+                                                    objBrasatiaException.Message = msgSaved
+                                                    While objBrasatiaException.Message = msgSaved AndAlso dsfrmGNL3_KMP.MoveNext
                                                         'Start for KMP_ DETAIL 
                                                         BaseClsFormGNL3_KMP = CType(dsfrmGNL3_KMP.Current, W23ACEntity.FormGNL3_KMPDetails)
                                                         ' On this path each KMP row gets the header ID in
@@ -258,7 +258,6 @@ Public Class FormGNL3_DALC
                                                         End If
 
                                                     End While
-                                                    objBrasatiaException.Message = msgSaved
                                                 Else
                                                     objBrasatiaException.Message = msgNotSaved
                                                     ' An entry update that affects no row, for example
@@ -421,23 +420,11 @@ Public Class FormGNL3_DALC
         Try
             If oCon.Open Then
                 oldbcmd = New OleDb.OleDbCommand
-                iSelectQuery = arr.Add("#SELECT * ")
-                iSelectTableName = arrTab.Add("FROM ")
-                iSelectQuery = arr.Add("W23AC_FormGNL3 ")
-                iSelectTableName = arrTab.Add("WHERE ")
-                iSelectQuery = arr.Add("ID_Tab2= ")
-                iSelectTableName = arrTab.Add("AND ")
-                iSelectQuery = arr.Add("W23AC_FormGNL3.id = 301")
+                iSelectQuery = arr.Add("#SELECT * FROM W23AC_FormGNL3 WHERE ID_Tab2= " & FYear & " ")
                 iSelectTableName = arrTab.Add("W23AC_FormGNL3")
-                iSelectQuery = arr.Add("W23AC_Form3")
-                iSelectTableName = arrTab.Add("W23AC_Form3")
-                iSelectQuery = arr.Add("W23AC_Form3.ID_Tab8= ")
-                iSelectTableName = arrTab.Add("W23AC_Form3")
-                iSelectQuery = arr.Add("W23AC_Form3KMP")
-                iSelectTableName = arrTab.Add("W23AC_Form3KMP")
                 iSelectQuery = arr.Add("#SELECT * FROM W23AC_Form3 WHERE ID_Tab8= " & ID_tbl2)
                 iSelectTableName = arrTab.Add("W23AC_Form3")
-                iSelectQuery = arr.Add("W23AC_FormGNL3KMP.FlagN1 = " & ID_tbl2)
+                iSelectQuery = arr.Add("#SELECT * FROM W23AC_FormGNL3KMP ")
                 iSelectTableName = arrTab.Add("W23AC_FormGNL3KMP")
                 oldbcmd.CommandType = CommandType.Text
                 dsData = oCon.GetDataSet(oldbcmd, arr, arrTab)
@@ -512,9 +499,9 @@ Public Class FormGNL3_DALC
         Return dsData
     End Function
     ''' <summary>
-    ''' Deletes in child-to-parent order: rows of W23ac_Form3KMP whose FlagN1 equals id, then
-    ''' entries whose ID_Tab8 equals id, then headers whose ID_Tab2 equals id. Each delete runs only
-    ''' when the one before removed at least one row. Message becomes msgSaved, and the work
+    ''' Deletes in child-to-parent order: rows of W23AC_FormGNL3KMP whose FlagN1 equals id, then
+    ''' entries whose ID_Tab8 equals id, then headers whose ID_Tab2 equals id. Each delete runs
+    ''' even when the one before removed no row. Message becomes msgSaved, and the work
     ''' commits, only when the last delete removes a row.
     ''' </summary>
     Public Function DeleteRec(ByVal id As Integer, _
@@ -527,16 +514,17 @@ Public Class FormGNL3_DALC
             objBrasatiaException = webexception
             If oCon.Open Then
                 If oCon.BeginTransaction() Then
+                    objBrasatiaException.Message = msgNotSaved
                     oldbcmd = New OleDb.OleDbCommand
                     oldbcmd.CommandType = CommandType.Text
-                    oldbcmd.CommandText = "#DELETE W23ac_Form3KMP WHERE FlagN1= " & id
-                    ' If no KMP row matches, neither later delete runs and Message is not set
-                    ' here, so the commit or rollback depends on the Message the caller passed in.
-                    If oCon.ExecuteNonQuery(oldbcmd) > 0 Then
+                    oldbcmd.CommandText = "#DELETE W23AC_FormGNL3KMP WHERE FlagN1= " & id
+                    ' The later deletes run even when no KMP row matches, and Message is set
+                    ' here, so the caller's earlier Message does not decide the outcome.
+                    If oCon.ExecuteNonQuery(oldbcmd) >= 0 Then
                         oldbcmd = New OleDb.OleDbCommand
                         oldbcmd.CommandType = CommandType.Text
                         oldbcmd.CommandText = "#DELETE FROM W23AC_Form3 WHERE ID_Tab8= " & id
-                        If oCon.ExecuteNonQuery(oldbcmd) > 0 Then
+                        If oCon.ExecuteNonQuery(oldbcmd) >= 0 Then
                             oldbcmd = New OleDb.OleDbCommand
                             oldbcmd.CommandType = CommandType.Text
                             oldbcmd.CommandText = "#DELETE FROM W23AC_FormGNL3 WHERE ID_Tab2= " & id
