@@ -97,6 +97,9 @@ Public Class FormII
                                     objBrasatiaException.Message = msgNotSaved
                                     Exit While
                                 End If
+                            Else
+                                objBrasatiaException.Message = msgNotSaved
+                                Exit While
                             End If
                         End If
                         ' Any not-saved result ends the loop, so nothing more is written before
