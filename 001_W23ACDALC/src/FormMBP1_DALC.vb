@@ -35,6 +35,7 @@ Public Class FormMBP1_DALC
         Dim objFormBP1 As FormMBP1
         Dim objFormMBP1_2 As FormMBP1_2
         Dim ok_Flag As Boolean = True
+        Me.webexception = webexception
         Try
             If conn_AC.Open() = True Then
                 If conn_AC.BeginTransaction = True Then
@@ -208,7 +209,7 @@ Public Class FormMBP1_DALC
                 ds = conn_Ac.GetDataSet(comands_mdb, String_tables, String_values)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             conn_Ac.Close()
             comands_mdb = Nothing
@@ -234,7 +235,7 @@ Public Class FormMBP1_DALC
                 ds = conn_Ac.GetDataSet(comands_mdb, String_tables, String_values)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comands_mdb = Nothing
@@ -263,7 +264,7 @@ Public Class FormMBP1_DALC
 
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comands_mdb = Nothing
@@ -319,7 +320,7 @@ Public Class FormMBP1_DALC
                 ds = conn_Ac.GetDataSet(comands_mdb, String_tables, String_values)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comands_mdb = Nothing
@@ -346,7 +347,7 @@ Public Class FormMBP1_DALC
                 ds = conn_Ac.GetDataSet(comands_mdb, String_tables, String_values)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             conn_Ac.Close()
 
@@ -367,9 +368,9 @@ Public Class FormMBP1_DALC
 
                 String_tables.Add("select * from tbl_CMP_Master ")
                 String_values.Add("cb_ListOfCompanies")
-                String_tables.Add("select * from tbl_FormMbp1_2 Where Flag_n2= " & ID_tbl2 & " and FIa_S='Transaction with directors (Loans)'")
+                String_tables.Add("select * from tbl_FormMbp1_2 Where Flag_n2= " & FYear & " and FIa_S='Transaction with directors (Loans)'")
                 String_values.Add("LoanInsertDetails")
-                String_tables.Add("select * from tbl_FormMbp1_2 Where Flag_n2= " & ID_tbl2 & " and Fie_S='Transaction with directors (Transfer for Effect)'")
+                String_tables.Add("select * from tbl_FormMbp1_2 Where Flag_n2= " & FYear & " and Fie_S='Transaction with directors (Transfer for Effect)'")
                 String_values.Add("ResponsibilityDtls")
 
 
@@ -382,7 +383,7 @@ Public Class FormMBP1_DALC
                 ds = conn_Ac.GetDataSet(comands_mdb, String_tables, String_values)
             End If
         Catch ex As Exception
-
+            Throw
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comands_mdb = Nothing
@@ -414,7 +415,7 @@ Public Class FormMBP1_DALC
                         'deleting from tbl_FormMBP1
                         comand_mdb.CommandType = CommandType.Text
                         comand_mdb.CommandText = "Delete from tbl_FormMBP1 Where FlagN1 = " & id
-                        If conn_AC.ExecuteNonQuery(comand_mdb) > 0 Then
+                        If conn_AC.ExecuteNonQuery(comand_mdb) >= 0 Then
 
                             Me.webexception.Message = WcModuleConst.ConIntRecordDeleted
                         Else
@@ -440,7 +441,7 @@ Public Class FormMBP1_DALC
             conn_AC = Nothing
         End Try
 
-
+        Return Me.webexception.Message = WcModuleConst.ConIntRecordDeleted
     End Function
 
 End Class
