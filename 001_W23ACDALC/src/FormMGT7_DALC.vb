@@ -95,7 +95,7 @@ Partial Public Class FormMGT7_DALC
 
         Dim comand_mdb As OleDbCommand
         Dim conn_Ac As New ConClass(strConnection)
-        Dim ok_Flag As Boolean = True
+        Dim ok_Flag As Boolean = False
         Dim alist_Query As New ArrayList
         Try
 
@@ -142,6 +142,8 @@ Partial Public Class FormMGT7_DALC
 
         Catch ex As Exception
             ok_Flag = False
+            webex.Message = WcModuleConst.ConIntErrorOccur
+            webex.DatabaseError = ex.Message
 
         Finally
 
@@ -260,6 +262,8 @@ Partial Public Class FormMGT7_DALC
             End If
 
         Catch ex As Exception
+            webex.Message = WcModuleConst.ConIntErrorOccur
+            webex.DatabaseError = ex.Message
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comand_mdb = Nothing
@@ -298,6 +302,8 @@ ByRef webex As BrasatiaException.BrasatiaException) As Integer
             End If
 
         Catch ex As Exception
+            webex.Message = WcModuleConst.ConIntErrorOccur
+            webex.DatabaseError = ex.Message
         Finally
             Dim bln_close_con As Boolean = conn_Ac.Close
             comand_mdb = Nothing
