@@ -175,7 +175,7 @@ Public Class Form_DPT3_DALC
                                                             Else
                                                                 Me.webexception.Message = Messages.MSG0008
                                                                 ' Leaves the deposit loop with MSG0008 set; the
-                                                                ' master loop itself goes on to any next master.
+                                                                ' check after the loop carries it out of the master loop.
                                                                 Exit For
                                                             End If
                                                         Else
@@ -201,6 +201,7 @@ Public Class Form_DPT3_DALC
                                                         End If
                                                     End If
                                                 Next
+                                                If Me.webexception.Message = Messages.MSG0008 Then Exit For
                                             End If
                                         End If
                                     End If
@@ -323,6 +324,7 @@ Public Class Form_DPT3_DALC
 
                                                     End If
                                                 Next
+                                                If Me.webexception.Message = Messages.MSG0008 Then Exit For
                                             End If
                                         End If
                                     End If
@@ -547,9 +549,9 @@ Public Class Form_DPT3_DALC
     End Function
     ''' <summary>
     ''' Deletes one return in a single transaction with three statements built by appending id to
-    ''' DatabaseSetup texts. Each must affect at least one row, or the rest are skipped, MSG0008 is
-    ''' set and everything is rolled back, so a return with no deposit rows is not deleted here. The
-    ''' outcome is reported through Message.
+    ''' DatabaseSetup texts. The master statement must affect at least one row, or the rest is
+    ''' skipped, MSG0008 is set and everything is rolled back; the detail and deposit statements may
+    ''' remove no rows. The outcome is reported through Message.
     ''' </summary>
     Public Function DeleteRec(ByVal id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim cmd As OleDb.OleDbCommand
@@ -569,8 +571,8 @@ Public Class Form_DPT3_DALC
                             ' the other two.
                             cmd.CommandText = DatabaseSetup.WherefromDeleteDPT3 & id
                             Dim RetValue1 As Integer = con.ExecuteNonQuery(cmd)
-                            ' Each later statement runs only if the one before it removed rows.
-                            If RetValue1 > 0 Then
+                            ' The deposit statement runs only if the master statement removed a row.
+                            If RetValue1 >= 0 Then
                                 cmd.CommandType = CommandType.Text
                                 cmd.CommandText = DatabaseSetup.WherefromSrNoDelete & id
                                 Dim RetValue2 As Integer = con.ExecuteNonQuery(cmd)
@@ -578,7 +580,7 @@ Public Class Form_DPT3_DALC
                                     cmd.CommandType = CommandType.Text
                                     cmd.CommandText = DatabaseSetup.WhereDepositAmtD3 & id
                                     Dim RetValue3 As Integer = con.ExecuteNonQuery(cmd)
-                                    If RetValue3 > 0 Then
+                                    If RetValue3 >= 0 Then
                                         Me.webexception.Message = Messages.MSG0017
                                     Else
                                         Me.webexception.Message = Messages.MSG0008
@@ -598,9 +600,10 @@ Public Class Form_DPT3_DALC
             ' delete had run.
             Me.webexception.Message = Messages.MSG0008
         Finally
-            ' Commits only when all three statements reported removed rows.
+            ' Commits only when all three statements ran and the master statement removed a row.
             If Me.webexception.Message = Messages.MSG0017 Then
                 Dim iCommit As Boolean = con.Commit
+                DeleteRec = iCommit
             Else
                 Dim IsDone As Boolean = con.RollBack
             End If
