@@ -15,7 +15,7 @@ Public Class Form_MGT_15_DALC
     ''' </summary>
     Private connStr As String
     ''' <summary>
-    ''' Set in Insert only after the transaction begins; its Message decides commit or rollback.
+    ''' Set at the start of Insert from the caller's object; its Message decides commit or rollback.
     ''' </summary>
     Dim Webexeption As BrasatiaException.BrasatiaException
     Private disposed As Boolean = False
@@ -56,15 +56,13 @@ Public Class Form_MGT_15_DALC
         Dim AlFld As New ArrayList
         Dim AlValuse As New ArrayList
 
+        Me.Webexeption = Webexeption 'Register Webexception
+        Me.Webexeption.Message = Messages.MSG0008
         Try
             If con.Open() Then
                 Select Case 1
                     Case 1
                         If con.BeginTransaction() Then
-                            ' Assigned inside the transaction block, so the field takes the
-                            ' caller's object only once Open and BeginTransaction have both
-                            ' succeeded.
-                            Me.Webexeption = Webexeption 'Register Webexception
                             For Each mgt_15 In alist_Master_Form_Mgt15
                                 If mgt_15.Id = 0 Then 'Insert Data
                                     Cmd = New OleDb.OleDbCommand
