@@ -243,6 +243,7 @@ Public Class Form_SH10_DALC
                         Else
                             '' Fail
                             Exception.Message = Failed
+                            Exit For
                         End If
                     Next
 
