@@ -240,6 +240,7 @@ Public Class Form_SH2_DALC
                         Else
                             '' Fail
                             Exception.Message = Failed
+                            Exit For
                         End If
                     Next
 
