@@ -236,6 +236,7 @@ Public Class Form_SH3_DALC
                         Else
                             '' Fail
                             Exception.Message = Failed
+                            Exit For
                         End If
                     Next
 
