@@ -242,6 +242,7 @@ Public Class Form_SH6_DALC
                             Me.webexception.Message = DatabaseSetup.TRANSACTION_SUCCESS_MESSAGE
                         Else
                             Me.webexception.Message = DatabaseSetup.TRANSACTION_FAIL_MESSAGE
+                            Exit For
                         End If
                     Next
 
