@@ -69,13 +69,14 @@ Public Class GenXML23ACA_DALC
         Dim RetVal As Boolean = True
 
         con = New ConClass(constr)
+        wex = webexception
+        wex.Message = ""
 
         Try
             If con.Open() = True Then
                 If con.BeginTransaction() = True Then
-                    ' With an empty list the loop never runs, so the outcome depends on
-                    ' whatever Message the caller's object already holds.
-                    wex = webexception
+                    ' With an empty list the loop never runs, so the cleared Message leads
+                    ' to a rollback.
                     For Each genEntity In alist_ValueAddtion
                         If genEntity.Id = 0 Then
                             cmd = New OleDbCommand
@@ -101,6 +102,9 @@ Public Class GenXML23ACA_DALC
                                     wex.Message = "Rollback"
                                     Exit For
                                 End If
+                            Else
+                                wex.Message = "Rollback"
+                                Exit For
                             End If
                         End If
 
