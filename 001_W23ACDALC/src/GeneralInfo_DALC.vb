@@ -72,13 +72,14 @@ Public Class GeneralInfo_DALC
         Dim SignDate As SigningDate
         Dim AudSRN As AuditorSRN
         Dim flg As Boolean = True
+        Me.BrasatiaExc = webexception
         Try
             ' If the connection or the transaction cannot be started, no rows are touched and
             ' control goes straight to Finally.
             If ConnClass.Open() Then
                 If ConnClass.BeginTransaction() Then
-                    ' The field is assigned only after the transaction starts; from here on each
-                    ' outcome is written into the caller's object.
+                    ' The field already refers to the caller's object; from here on each
+                    ' outcome is written into it.
                     Me.BrasatiaExc = webexception
                     Dim rowNo As Integer
                     ' For Each casts every item to GeneralInformation. An item of another type
@@ -288,6 +289,7 @@ Public Class GeneralInfo_DALC
         Dim agenInfo As GeneralInformation
         Dim arrRow As Object
         Dim flg As Boolean = True
+        Me.BrasatiaExc = webexception
         Try
             If ConnClass.Open() Then
                 If ConnClass.BeginTransaction() Then
@@ -447,7 +449,7 @@ Public Class GeneralInfo_DALC
                 ' Sorting by fromdate descending puts the most recent financial year in the first
                 ' row.
                 arrTables.Add("Select * from YearMaster order by fromdate desc")
-                arrTableName.Add("tblGeneralInfo")
+                arrTableName.Add("YearMaster")
                 Dcmd.CommandType = CommandType.Text
                 dsFromInfo = ConnClass.GetDataSet(Dcmd, arrTables, arrTableName)
             End If
@@ -633,6 +635,7 @@ Public Class GeneralInfo_DALC
         Dim princpalbusiness As Tbl_princpalBuss_Entity
         Dim objDRBO As GeneralInformation
         Dim flg As Boolean = True
+        Me.BrasatiaExc = webexception
         Try
             If ConnClass.Open() Then
                 If ConnClass.BeginTransaction Then
