@@ -361,6 +361,7 @@ Public Class GetRemotClassObject
         ' Second merge: the country-code master, read through the same XmlStructureMas_DALC
         ' instance.
         dsXBRL = objXmlMas.GetData_CountryCodeMaster
+        objXmlMas.Dispose()
         If (Not dsXBRL Is Nothing) Then
             ' Same missing-table guard as above, keyed on tbl_CountryCodeMaster.
             If (Not dsXBRL.Tables(tbl_CountryCodeMaster) Is Nothing) Then
@@ -555,8 +556,9 @@ Public Class GetRemotClassObject
     Public Function WordDocMaster_InsertDocMaster(ByVal alist_WordDocMaster As ArrayList, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim obj As New CompanyMaster
         WordDocMaster_InsertDocMaster = obj.InsertDocMaster(alist_WordDocMaster, webexception)
-        ' Only the reference is cleared; no Dispose call is made on this CompanyMaster, unlike
-        ' the other CompanyMaster wrappers.
+        ' The CompanyMaster is disposed, as in the other CompanyMaster wrappers, and the
+        ' reference is cleared.
+        obj.Dispose()
         obj = Nothing
     End Function
 #End Region
@@ -5722,11 +5724,12 @@ Public Class GetRemotClassObject
             End If
         End If
 
-        ' This check sits outside the null guard, so the method relies on GetDirectorlist
-        ' returning a DataSet.
-        If (Not ds.Tables(tbl_ProSub) Is Nothing) Then
-            FormINC_DALC_adddir.Tables.Add(ds.Tables(tbl_ProSub).Copy)
-            FormINC_DALC_adddir.AcceptChanges()
+        ' Guarded like the checks around it, so a missing DataSet skips this table.
+        If (Not ds Is Nothing) Then
+            If (Not ds.Tables(tbl_ProSub) Is Nothing) Then
+                FormINC_DALC_adddir.Tables.Add(ds.Tables(tbl_ProSub).Copy)
+                FormINC_DALC_adddir.AcceptChanges()
+            End If
         End If
 
         If (Not ds Is Nothing) Then
