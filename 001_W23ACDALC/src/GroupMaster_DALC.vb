@@ -109,12 +109,12 @@ Public Class GroupMaster_DALC
 
         Try
 
+            m_BrasatiaException = webexception
             If con.Open Then
                 If con.BeginTransaction Then
                     ' The ArrayList element is assigned to the typed variable, so an element of
                     ' another type throws at this line.
                     ftMaster = alist_GMast(0)
-                    m_BrasatiaException = webexception
                     sFreeFlow_Cmd = New OleDbCommand
                     ' If GetInsertQuery returns False, that is recorded as a failure and no
                     ' statement is sent.
@@ -138,6 +138,7 @@ Public Class GroupMaster_DALC
 
 
         Catch objException As Exception
+            m_BrasatiaException.Message = DBConstants.DB_FAILURE
 
         Finally
             ' The commit decision rests only on the Message text. Every branch above that is not a
@@ -174,10 +175,10 @@ Public Class GroupMaster_DALC
 
         Try
 
+            m_BrasatiaException = webexception
             If con.Open Then
                 If con.BeginTransaction Then
                     ftMaster = alist_GMast(0)
-                    m_BrasatiaException = webexception
                     sFreeFlow_Cmd = New OleDbCommand
                     If (DatabaseSetup.GetUpdateQuery(ftMaster, sFreeFlow_Cmd, DatabaseSetup.tbGroupMaster)) Then
                         If (con.ExecuteNonQuery(sFreeFlow_Cmd) > 0) Then
@@ -197,6 +198,7 @@ Public Class GroupMaster_DALC
 
 
         Catch objException As Exception
+            m_BrasatiaException.Message = DBConstants.DB_FAILURE
 
         Finally
             If (m_BrasatiaException.Message = DBConstants.DB_SUCCESS) Then
