@@ -204,6 +204,7 @@ Public Class MBP_3_DALC
         Finally
             If (m_webexception.Message = DBConstants.DB_SUCCESS) Then
                 con.Commit()
+                bDeleteRec_Status = True
             Else
                 bDeleteRec_Status = False
                 con.RollBack()
@@ -240,6 +241,7 @@ Public Class MBP_3_DALC
                             m_webexception.Message = DBConstants.DB_SUCCESS
                         Else
                             m_webexception.Message = DBConstants.DB_FAILURE
+                            Exit For
                         End If
                     Next
                 End If
@@ -250,6 +252,7 @@ Public Class MBP_3_DALC
         Finally
             If (m_webexception.Message = DBConstants.DB_SUCCESS) Then
                 con.Commit()
+                bDeleteRec_Status = True
             Else
                 bDeleteRec_Status = False
                 con.RollBack()
