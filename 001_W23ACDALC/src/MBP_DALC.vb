@@ -127,9 +127,9 @@ Public Class MBP_4_DALC
                     '=======================for MBP_4_2
                     For Each objMBP_42 In alist_From_MBP_42
 
-                        ' This loop is reached even when the first loop ended on FAIL. Each
-                        ' row written here sets Message again, so the final Message reflects
-                        ' the last row written in either list.
+                        ' This loop is reached even when the first loop ended on FAIL, and
+                        ' then ends before writing anything, so Message stays at FAIL.
+                        If alist_From_MBP_4.Count > 0 AndAlso Me.m_Exception.Message = status.FAIL Then Exit For
                         If objMBP_42.Id = status.initial_Value Then
 
 
@@ -243,13 +243,12 @@ Public Class MBP_4_DALC
                     ' id is an Integer, so concatenating it puts only digits, and possibly a
                     ' minus sign, into the SQL text.
                     cmd.CommandText = "delete from " & RegisterMBP_4.TAB_NAME_M4 & " where " & RegisterMBP_4.COMP_ID_M4 & "=" & id
-                    ' The row count of this first delete is not checked. Whether the
-                    ' transaction commits depends only on the second delete removing at least
-                    ' one row.
-                    Concls.ExecuteNonQuery(cmd)
+                    ' The row counts of both deletes are added. The transaction commits when
+                    ' either delete removes at least one row.
+                    Dim deleted As Integer = Concls.ExecuteNonQuery(cmd)
                     cmd.CommandText = "delete from " & RegisterMBP_42.TAB_NAME_M42 & " where " & RegisterMBP_42.COMP_ID_M42 & "=" & id
 
-                    If Concls.ExecuteNonQuery(cmd) > status.initial_Value Then
+                    If deleted + Concls.ExecuteNonQuery(cmd) > status.initial_Value Then
                         Me.m_Exception.Message = status.SUCCESS
                     Else
                         Me.m_Exception.Message = status.FAIL
@@ -264,8 +263,8 @@ Public Class MBP_4_DALC
             ' branch taken depends on the caller's value.
             If Me.m_Exception.Message = status.SUCCESS Then
                 Concls.Commit()
-            Else
                 result = status.SUCCESS_VALUE
+            Else
                 Concls.RollBack()
             End If
             Concls.Close()
@@ -565,8 +564,8 @@ Public Class MBP_DALC
         Finally
             If Me.m_Exception.Message = status.SUCCESS Then
                 Concls.Commit()
-            Else
                 result = status.SUCCESS_VALUE
+            Else
                 Concls.RollBack()
             End If
             Concls.Close()
@@ -602,12 +601,13 @@ Public Class MBP_DALC
                         ' pass would add another value to a query that has one placeholder.
                         cmd.Parameters.Clear()
                         cmd.Parameters.AddWithValue("?", alistId.Item(i))
-                        ' Message is overwritten on each pass, so the commit decision in
-                        ' Finally follows the row count of the last id only.
+                        ' The first id that deletes no row sets FAIL and ends the loop, so
+                        ' Finally rolls back the whole batch.
                         If Concls.ExecuteNonQuery(cmd) > status.initial_Value Then
                             Me.m_Exception.Message = status.SUCCESS
                         Else
                             Me.m_Exception.Message = status.FAIL
+                            Exit For
                         End If
                     Next
                 End If
@@ -617,8 +617,8 @@ Public Class MBP_DALC
         Finally
             If Me.m_Exception.Message = status.SUCCESS Then
                 Concls.Commit()
-            Else
                 result = status.SUCCESS_VALUE
+            Else
                 Concls.RollBack()
             End If
             Concls.Close()
