@@ -55,11 +55,11 @@ Public Class NewNotesTagging_DALC
         Dim insertid As Integer = status.FAIL_VALUE
 
         Try
+            Me.m_Exception = webexception
             If Conn.Open() Then
 
                 If Conn.BeginTransaction() Then
 
-                    Me.m_Exception = webexception
 
                     For Each obj_NewNotesTagging In alist_NewNotesTagging
 
@@ -206,9 +206,9 @@ Public Class NewNotesTagging_DALC
         Finally
             If Me.m_Exception.Message = status.SUCCESS Then
                 Conn.Commit()
+                DeleteRec = status.SUCCESS_VALUE
             Else
                 Conn.RollBack()
-                DeleteRec = status.SUCCESS_VALUE
             End If
             Conn.Close()
             Conn = Nothing
