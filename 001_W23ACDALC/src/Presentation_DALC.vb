@@ -75,6 +75,8 @@ Public Class Presentation_DALC
                     ' empty also ends in a rollback.
                     If (Conn.ExecuteNonQuery(Command) = 0) Then
                         webexception.Message = "Updation Failed"
+                    Else
+                        webexception.Message = "Information Updated successfully"
                     End If
                 End If
             End If
@@ -86,6 +88,7 @@ Public Class Presentation_DALC
             ' passed object already carried, rolls the delete back.
             If (webexception.Message = "Information Updated successfully") Then
                 Dim IsCommit As Boolean = Conn.Commit
+                IsDeleted = IsCommit
             Else
                 Dim IsRollBack As Boolean = Conn.RollBack
                 IsDeleted = False
@@ -158,12 +161,13 @@ Public Class Presentation_DALC
                                 OBSAccount.Remove(rowno)
                             End If
                             OBSAccount.Add(rowno, increment)
-                            ' Message is overwritten for every item, so after the loop it reflects
-                            ' the last item. An empty list leaves whatever Message the passed
-                            ' object already held.
+                            ' Message is set for every item, and the first failure ends the loop,
+                            ' so a later item cannot hide it. An empty list leaves whatever
+                            ' Message the passed object already held.
                             webexception.Message = "Information Updated successfully"
                         Else
                             webexception.Message = "Updation Failed"
+                            Exit For
                         End If
 
                     Next
@@ -180,6 +184,7 @@ Public Class Presentation_DALC
 
             If (webexception.Message = "Information Updated successfully") Then
                 Dim bIsCommit As Boolean = ConClass.Commit
+                bIsInserted = bIsCommit
             Else
                 Dim bIsRollBack As Boolean = ConClass.RollBack
                 bIsInserted = False
@@ -270,6 +275,7 @@ Public Class Presentation_DALC
                             webexception.Message = "Information Updated successfully"
                         Else
                             webexception.Message = "Updation Failed"
+                            Exit For
                         End If
 
 
@@ -285,6 +291,7 @@ Public Class Presentation_DALC
         Finally
             If (webexception.Message = "Information Updated successfully") Then
                 Dim bIsCommit As Boolean = ConClass.Commit
+                bIsInserted = bIsCommit
             Else
                 Dim bIsRollBack As Boolean = ConClass.RollBack
                 bIsInserted = False
