@@ -57,10 +57,10 @@ Public Class ProductGroupDetails_DALC
         Dim Flg_Id As Integer
         Dim flg As Boolean = False
         Try
+            W_ex = webexception
             If Wcon.Open() Then
-                ' W_ex is assigned and the loop runs only when the transaction opens.
+                ' The loop runs only when the transaction opens.
                 If Wcon.BeginTransaction Then
-                    W_ex = webexception
                     Dim ind As Integer
                     Dim alistenum As IEnumerator = alist_ProductGroupDetails.GetEnumerator
                     For ind = 0 To alist_ProductGroupDetails.Count - 1    ' Do for each line
@@ -102,7 +102,7 @@ Public Class ProductGroupDetails_DALC
             ' Commits only when the message left by the last processed row is
             ' TransactionCommitted. Since the loop stops at the first failure, that means every
             ' processed row succeeded.
-            If W_ex.Message = TransactionCommitted Then Wcon.Commit() Else Dim flg1 As Boolean = Wcon.RollBack : flg = False
+            If W_ex.Message = TransactionCommitted Then flg = Wcon.Commit() Else Dim flg1 As Boolean = Wcon.RollBack : flg = False
             Wcon.Close() : Wcon = Nothing : Wcom = Nothing
         End Try
         Return flg
@@ -189,7 +189,7 @@ Public Class ProductGroupDetails_DALC
             W_ex.DatabaseError = ex.Message
         Finally
             If W_ex.Message = TransactionCommitted Then
-                Dim b As Boolean = wcon.Commit
+                Flg = wcon.Commit
             Else
                 wcon.RollBack()
                 Flg = False
@@ -245,9 +245,9 @@ Public Class ProductGroupDetails_DALC
         Dim Wcon As New ConClass(strConnString)
         Dim Product As Products
         Try
+            W_ex = webexception
             If Wcon.Open() Then
                 If Wcon.BeginTransaction Then
-                    W_ex = webexception
                     Dim ind As Integer
                     Dim alist As IEnumerator = alist_Products.GetEnumerator
                     For ind = 0 To alist_Products.Count - 1    ' Do for each line
@@ -305,9 +305,9 @@ Public Class ProductGroupDetails_DALC
         Dim flg As Boolean = False
         Dim Flg_Id As Integer
         Try
+            W_ex = webexception
             If Wcon.Open() Then
                 If Wcon.BeginTransaction Then
-                    W_ex = webexception
                     Dim ind As Integer
                     Dim alistenum As IEnumerator = alist_Products.GetEnumerator
                     For ind = 0 To alist_Products.Count - 1    ' Do for each line
@@ -341,7 +341,7 @@ Public Class ProductGroupDetails_DALC
             W_ex.Message = TransactionRollBacked
             W_ex.DatabaseError = ex.Message
         Finally
-            If W_ex.Message = TransactionCommitted Then Dim b As Boolean = Wcon.Commit Else Wcon.RollBack() : flg = False
+            If W_ex.Message = TransactionCommitted Then flg = Wcon.Commit Else Wcon.RollBack() : flg = False
             Dim c As Boolean = Wcon.Close
             Wcon = Nothing : Wcom = Nothing
         End Try
@@ -404,7 +404,7 @@ Public Class ProductGroupDetails_DALC
             W_ex.DatabaseError = ex.Message
         Finally
             If W_ex.Message = TransactionCommitted Then
-                Dim b As Boolean = wcon.Commit
+                Flg = wcon.Commit
             Else
                 Dim C As Boolean = wcon.RollBack
                 Flg = False
@@ -454,9 +454,9 @@ Public Class ProductGroupDetails_DALC
         Dim Product As ComplianceQnttyInfo
         Dim flg As Boolean = False
         Try
+            W_ex = webexception
             If Wcon.Open() Then
                 If Wcon.BeginTransaction Then
-                    W_ex = webexception
                     Dim ind As Integer
                     Dim alist As IEnumerator = alist_CpmlQntty.GetEnumerator
                     For ind = 0 To alist_CpmlQntty.Count - 1    ' Do for each line
@@ -497,7 +497,7 @@ Public Class ProductGroupDetails_DALC
             ' rollback message reaches the caller.
             W_ex.Message = TransactionRollBacked
         Finally
-            If W_ex.Message = TransactionCommitted Then Dim b As Boolean = Wcon.Commit Else Dim C As Boolean = Wcon.RollBack : flg = False
+            If W_ex.Message = TransactionCommitted Then flg = Wcon.Commit Else Dim C As Boolean = Wcon.RollBack : flg = False
             Wcon.Close()
             Wcon = Nothing
         End Try
