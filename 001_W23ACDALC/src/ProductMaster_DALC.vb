@@ -42,11 +42,12 @@ Public Class ProductMaster_DALC
         Dim Wcon As New ConClass(DatabaseSetup.DBOrganisation)
         Dim flg As Boolean = False
         Dim prodMas As ProductGroupMaster
+        W_ex = webexception
+        W_ex.Message = TransactionRollBacked
         Try
             If Wcon.Open() Then
                 If Wcon.BeginTransaction() Then
                     prodMas = alist_prodMas(0)
-                    W_ex = webexception
                     Wcom = New OleDbCommand
                     If DatabaseSetup.GetInsertQuery(prodMas, Wcom, DBProductGroupMaster) Then
                         If Wcon.ExecuteNonQuery(Wcom) > 0 Then
@@ -58,9 +59,10 @@ Public Class ProductMaster_DALC
                 End If
             End If
         Catch ex As Exception
+            W_ex.DatabaseError = ex.Message
         Finally
             If W_ex.Message = TransactionCommitted Then
-                Dim b As Boolean = Wcon.Commit
+                Dim b As Boolean = Wcon.Commit : flg = b
             Else
                 Dim a As Boolean = Wcon.RollBack : flg = False
             End If
@@ -95,6 +97,7 @@ Public Class ProductMaster_DALC
                 End If
             End If
         Catch ex As Exception
+            Throw
         Finally
             Dim b As Boolean = Wcon.Close
             Wcon = Nothing
@@ -128,6 +131,7 @@ Public Class ProductMaster_DALC
                 End If
             End If
         Catch ex As Exception
+            Throw
         Finally
             Dim b As Boolean = Wcon.Close
             Wcon = Nothing
@@ -145,11 +149,12 @@ Public Class ProductMaster_DALC
         Dim Wcon As New ConClass(DatabaseSetup.DBOrganisation)
         Dim flg As Boolean = False
         Dim prodMas As ProductGroupMaster
+        W_ex = webexception
+        W_ex.Message = TransactionRollBacked
         Try
             If Wcon.Open() Then
                 If Wcon.BeginTransaction() Then
                     prodMas = alist_prodMas(0)
-                    W_ex = webexception
                     Wcom = New OleDbCommand
                     If DatabaseSetup.GetUpdateQuery(prodMas, Wcom, DBProductGroupMaster) Then
                         If Wcon.ExecuteNonQuery(Wcom) > 0 Then
@@ -161,9 +166,10 @@ Public Class ProductMaster_DALC
                 End If
             End If
         Catch ex As Exception
+            W_ex.DatabaseError = ex.Message
         Finally
             If W_ex.Message = TransactionCommitted Then
-                Dim b As Boolean = Wcon.Commit
+                Dim b As Boolean = Wcon.Commit : flg = b
             Else
                 Dim a As Boolean = Wcon.RollBack : flg = False
             End If
