@@ -147,7 +147,7 @@ Partial Public Class ShareLedgerFolio_DALC
         Dim FolioNo As String = ""
         Try
             lstFields = New Dictionary(Of String, String)
-            lstFields.Add("tbl", "Select count(*) as cnt,FolioNo from ShareLedgerFolio where ShareAuthCapitalId=" & AuthCapialId & " and [ShareLedgerFolio.SHARESAHOLDERNAME]=" & prmApplicantId)
+            lstFields.Add("tbl", "Select count(*) as cnt,FolioNo from ShareLedgerFolio where ShareAuthCapitalId=" & AuthCapialId & " and ShareLedgerFolio.[SHARESAHOLDERNAME]=" & prmApplicantId & " group by FolioNo")
             Dim ds As DataSet = GetData(lstFields, webex)
             If Not ds Is Nothing Then
                 If Not ds.Tables Is Nothing Then
@@ -199,9 +199,8 @@ Partial Public Class ShareLedgerFolio_DALC
                             For Each dr As DataRow In drArrSLF
                                 ' Appending "" turns a DBNull column into an empty string.
                                 DiNo = CStr(dr("Distinctive") & "")
-                                ' A value with no digits, or with digits exceeding Int32, makes
-                                ' getLengthNoStr throw. The Catch then ends the scan, and the best
-                                ' value found so far is returned.
+                                ' A value with no digits scores 0, and long digit runs are
+                                ' scored as a Double so the scan continues over every row.
                                 currlen = getLengthNoStr(DiNo)
                                 ' The first row seeds the result and its score; while the result
                                 ' is still empty, each later row seeds it again.
@@ -385,18 +384,18 @@ Partial Public Class ShareLedgerFolio_DALC
     End Function
     ''' <summary>
     ''' Joins every run of digits in Lstr in order and parses the result, so "A12-B34" gives 1234
-    ''' rather than a length. A string with no digits becomes Convert.ToInt32(""), which throws
-    ''' FormatException, and a number above Int32.MaxValue throws OverflowException. Callers rely on
-    ''' their own Catch for both.
+    ''' rather than a length. A string with no digits gives 0, and the number is read as a Double,
+    ''' so long digit runs do not overflow.
     ''' </summary>
-    Private Function getLengthNoStr(ByVal Lstr As String) As Integer
+    Private Function getLengthNoStr(ByVal Lstr As String) As Double
         Dim intresult As String = String.Empty
         Dim mresult As MatchCollection
         mresult = Regex.Matches(Lstr, "[0-9]+")
         For Each m As Match In mresult
             intresult += m.ToString()
         Next
-        Return Convert.ToInt32(intresult)
+        If intresult.Length = 0 Then Return 0
+        Return Convert.ToDouble(intresult)
     End Function
 
     ''' <summary>
@@ -463,6 +462,7 @@ Partial Public Class ShareLedgerFolio_DALC
                     ' CInt of a DBNull result throws, and the Catch turns that into
                     ' ExceptionMessage and a return of 0.
                     iNewId = CInt(cn.ExecuteScalar(cmd))
+                    li_BrasatiaException.Message = Message.DBSuccessful
                     cmd = Nothing
                 End If
             End If
