@@ -48,10 +48,10 @@ Public Class SubsidiaryComp_DALC : Implements IDisposable
         Dim bretval As Boolean = False
         Dim cmd As OleDb.OleDbCommand
         Dim temp As SubsdiaryCompany
+        li_BrasatiaException = webexception
         Try
             If cn.Open() Then
                 If cn.BeginTransaction() Then
-                    li_BrasatiaException = webexception
                     Dim iCount As Integer = 0
                     ' iCount stays 0, so an item with Id 0 is inserted and any other Id is
                     ' updated.
