@@ -123,7 +123,8 @@ Public Class TransAdditionl_DALC
 
 
         Catch ex As Exception
-
+            webex.Message = BrasatiaException.Message.ExceptionMessage
+            webex.DatabaseError = ex.Message
         Finally
             objcom.Close()
             cmd = Nothing
@@ -169,7 +170,8 @@ Public Class TransAdditionl_DALC
 
 
         Catch ex As Exception
-
+            webex.Message = BrasatiaException.Message.ExceptionMessage
+            webex.DatabaseError = ex.Message
         Finally
             objcom.Close()
             cmd = Nothing
@@ -211,7 +213,8 @@ Public Class TransAdditionl_DALC
 
 
         Catch ex As Exception
-
+            webex.Message = BrasatiaException.Message.ExceptionMessage
+            webex.DatabaseError = ex.Message
         Finally
             objcom.Close()
             cmd = Nothing
@@ -231,6 +234,7 @@ Public Class TransAdditionl_DALC
         Dim blnSuccess As Boolean = False
         Try
             Me.exceptionObj = webexception
+            exceptionObj.Message = DatabaseSetup.DeletionFailed
             If objCon.Open() Then
                 If objCon.BeginTransaction Then
 
