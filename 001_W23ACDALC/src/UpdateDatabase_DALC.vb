@@ -65,7 +65,7 @@ Imports BrasatiaException
                     ' databases.
                     ds = Con_Add.GetDataSet(Cmd, ProcNames, TableNames)
                     'update data in core setup
-                    UpdateCoreDatabase(Con_Add)
+                    If Not UpdateCoreDatabase(Con_Add) Then UpdateDatabase = False
                     ' The core connection is closed before the company updates start, because
                     ' UpdateCompDatabase opens its own connection for each database.
                     Con_Add.Close()
@@ -73,7 +73,7 @@ Imports BrasatiaException
                     Con_Add = Nothing
 
                     'update data in the core company database
-                    UpdateCompDatabase(0)
+                    If Not UpdateCompDatabase(0) Then UpdateDatabase = False
                     'update data in each company database
                     If Not ds Is Nothing Then
                         If Not ds.Tables("CompanyData") Is Nothing Then
@@ -81,15 +81,16 @@ Imports BrasatiaException
                                 ' Each row's COMP_CODE picks one company database. For example,
                                 ' code 3 opens DatabaseSetup.DBComp & "3" &
                                 ' DatabaseSetup.DBAdditional.
-                                UpdateCompDatabase(CInt(dr("COMP_CODE")))
+                                If Not UpdateCompDatabase(CInt(dr("COMP_CODE"))) Then UpdateDatabase = False
                             Next
                         End If
                     End If
                 End If
             Catch ex As Exception
-                ' An exception stops the remaining company updates. False here comes only from
-                ' exceptions that reach this Catch; the Boolean results of UpdateCoreDatabase and
-                ' UpdateCompDatabase are not read.
+                ' An exception stops the remaining company updates and closes the core connection
+                ' if it is still open. False is also returned when UpdateCoreDatabase or
+                ' UpdateCompDatabase reports a failure.
+                If Not Con_Add Is Nothing Then Con_Add.Close()
                 UpdateDatabase = False
             End Try
 
@@ -214,7 +215,7 @@ Imports BrasatiaException
                 Insert_INTO_UPDATE_CLASS_TABLE_CATEGORIES("1", "Standard", 0, 8, 11, Conn)
                 ' These category calls are not gated by revision. The count query inside
                 ' Insert_INTO_UPDATE_CLASS_TABLE_CATEGORIES is what keeps a repeat run from adding
-                ' the same category code again.
+                ' the same category code to the same class again.
                 Insert_INTO_UPDATE_CLASS_TABLE_CATEGORIES("2", "Under 16", 0, 8, 11, Conn)
                 Insert_INTO_UPDATE_CLASS_TABLE_CATEGORIES("A", "Adult", 0, 8, 11, Conn)
                 Insert_INTO_UPDATE_CLASS_TABLE_CATEGORIES("B", "Adult", 0, 8, 11, Conn)
@@ -269,12 +270,13 @@ Imports BrasatiaException
             Dim Command As New OleDbCommand
 
             Command.CommandType = CommandType.Text
-            Command.CommandText = "SELECT COUNT(0) FROM ClassCategories WHERE CATEGORY_CODE =@category_code"
+            Command.CommandText = "SELECT COUNT(0) FROM ClassCategories WHERE CATEGORY_CODE =@category_code AND CLASS_CODE =@classcode"
             Command.Parameters.Add(DatabaseSetup.AddParameter("@category_code", CategoryCode, OleDb.OleDbType.VarChar))
-            ' If any row already has this category code, the method exits before inserting.
+            Command.Parameters.Add(DatabaseSetup.AddParameter("@classcode", ClassCode, OleDb.OleDbType.VarWChar))
+            ' If a row already has this category code for this class code, the method exits before inserting.
             If CDbl(ConName.ExecuteScalar(Command)) > 0 Then Exit Sub
 
-            ' A fresh command is used so the parameter added for the count query is not carried
+            ' A fresh command is used so the parameters added for the count query are not carried
             ' into the insert.
             Command = New OleDbCommand
 
