@@ -20,6 +20,7 @@ Public Class UpdateDatabaseword_DALC
     ''' version can be read.
     ''' </summary>
     Dim Old_Rev_No_Doc As Double
+    Dim Rev_Read_Failed As Boolean
     Dim drow_ResolutionTypeMas As ResolutionTypeMas
     Dim Data_DesignerMas As W23ACEntity.DesignerMas
     Dim drow_ResolutionMas As ResolutionMas
@@ -36,6 +37,7 @@ Public Class UpdateDatabaseword_DALC
         ' Read_Revision must run first, since every template query below filters on
         ' Old_Rev_No_Doc.
         Read_Revision()
+        If Rev_Read_Failed Then Return False
         Dim command As OleDb.OleDbCommand
         Dim ConComp As ConClass
         Dim Conacc As ConClass
@@ -54,7 +56,7 @@ Public Class UpdateDatabaseword_DALC
                     ' ArrayOfTables holds the queries and ArrayOfData the table names their
                     ' results are stored under, paired by position; the code below reads the
                     ' tables back by those names.
-                    ArrayOfTables.Add("select * from Designer_Mas where Rev_No=" & Old_Rev_No_Doc)
+                    ArrayOfTables.Add("select * from Designer_Mas where Rev_No=" & Old_Rev_No_Doc.ToString(System.Globalization.CultureInfo.InvariantCulture))
                     ArrayOfData.Add("Designer_Mas")
                     command.CommandType = CommandType.StoredProcedure
                     mdlDataset = ConComp.GetDataSet(command, ArrayOfTables, ArrayOfData)
@@ -117,7 +119,7 @@ Public Class UpdateDatabaseword_DALC
                         ArrayOfTables = New ArrayList
                         ArrayOfData = New ArrayList
                         command = New OleDb.OleDbCommand
-                        ArrayOfTables.Add("select * From Resolution_Type_Mas where Rev_No=" & Old_Rev_No_Doc)
+                        ArrayOfTables.Add("select * From Resolution_Type_Mas where Rev_No=" & Old_Rev_No_Doc.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         ArrayOfData.Add("Resolution_Type_Mas")
                         command.CommandType = CommandType.StoredProcedure
                         mdlDataset = ConComp.GetDataSet(command, ArrayOfTables, ArrayOfData)
@@ -206,7 +208,7 @@ Public Class UpdateDatabaseword_DALC
                             ' through mdlDataset1.
                             ArrayOfTables.Add("Select * From Resolution_Type_Mas")
                             ArrayOfData.Add("Resolution_Type_Mas")
-                            ArrayOfTables.Add("select * from Resolution_Mas where Rev_No=" & Old_Rev_No_Doc)
+                            ArrayOfTables.Add("select * from Resolution_Mas where Rev_No=" & Old_Rev_No_Doc.ToString(System.Globalization.CultureInfo.InvariantCulture))
                             ArrayOfData.Add("Resolution_Mas")
                             command.CommandType = CommandType.StoredProcedure
                             mdlDataset = ConComp.GetDataSet(command, ArrayOfTables, ArrayOfData)
@@ -287,7 +289,8 @@ Public Class UpdateDatabaseword_DALC
                                 Else
                                     res = False
                                 End If
-
+                            Else
+                                res = False
                             End If
                         Else
                             res = False
@@ -328,11 +331,12 @@ Public Class UpdateDatabaseword_DALC
         Dim xmlelement As Xml.XmlNodeList
         Dim filepath As String = (Application.StartupPath & "\XML.xml")
 
-        ' Any failure, such as a missing file, no Version element or non-numeric text, leaves
-        ' Old_Rev_No_Doc at 0 because the exception is swallowed before the assignment completes;
-        ' template queries then select Rev_No=0.
+        ' A missing file leaves Old_Rev_No_Doc at 0, and template queries then select Rev_No=0.
+        ' No Version element or non-numeric text sets Rev_Read_Failed, and UpdateDatabase returns
+        ' False.
         Old_Rev_No_Doc = 0.0
         Old_Rev_No_Doc = 0.0
+        Rev_Read_Failed = False
         Try
             If System.IO.File.Exists(Application.StartupPath & "\XML.xml") Then
 
@@ -341,14 +345,16 @@ Public Class UpdateDatabaseword_DALC
                 xmlfile.XmlResolver = Nothing
                 xmlfile.Load(filepath)
                 xmlelement = xmlfile.GetElementsByTagName("Version")
-                ' Only the first Version element is read, and CDbl parses its text with the
-                ' current culture.
-                Old_Rev_No_Doc = CDbl(xmlelement(0).InnerText)
+                ' Only the first Version element is read, and its text is parsed with the
+                ' invariant culture.
+                Old_Rev_No_Doc = Double.Parse(xmlelement(0).InnerText, System.Globalization.CultureInfo.InvariantCulture)
                 If Old_Rev_No_Doc = 0.0 Then
                     Old_Rev_No_Doc = 0.0
                 End If
             End If
         Catch ex As Exception
+            Old_Rev_No_Doc = 0.0
+            Rev_Read_Failed = True
         End Try
     End Sub
     ''' <summary>
