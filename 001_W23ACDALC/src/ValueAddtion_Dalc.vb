@@ -36,10 +36,12 @@ Public Class ValueAddtion_Dalc
         Dim ConComp As New ConClass(constringforoff)
 
         Dim res As Boolean = True
+        Me.webex = webexception
+        Me.webex.Message = "15"
         Try
             If ConComp.Open() Then
                 If ConComp.BeginTransaction() Then
-                    Me.webex = webexception
+                    Me.webex.Message = "00"
 
                     Dim command As OleDb.OleDbCommand
                     For Each objValueAddtion As ValueAddtion In alist_ValueAddtion
@@ -64,6 +66,9 @@ Public Class ValueAddtion_Dalc
                                     Me.webex.Message = "15"
                                     Exit For
                                 End If
+                            Else
+                                Me.webex.Message = "15"
+                                Exit For
                             End If
                         End If
                         If Me.webex.Message = "15" Then
@@ -75,9 +80,9 @@ Public Class ValueAddtion_Dalc
         Catch ex As Exception
             Me.webex.Message = "15"
         Finally
-            ' Commit depends only on the last Message value. With an empty list, or if the
-            ' connection or transaction did not open, the loop never sets it, and the caller's
-            ' incoming Message decides between commit and rollback.
+            ' Commit depends only on the last Message value. It starts at "15" and becomes "00"
+            ' once the transaction begins, so an empty list commits, and a connection or
+            ' transaction that did not open rolls back.
             If Me.webex.Message = "00" Then
                 ConComp.Commit()
             Else
