@@ -66,6 +66,8 @@ Public Class WordDocMaster_DALC
         Try
             Dim tranValue As Boolean
 
+            WebtelexceptionWordDocMaster = webexception
+
             openValue = con.Open()
 
             If (openValue = True) Then
@@ -105,6 +107,9 @@ Public Class WordDocMaster_DALC
                                         WebtelexceptionWordDocMaster.Message = "e"
                                         Exit For
                                     End If
+                                Else
+                                    WebtelexceptionWordDocMaster.Message = "e"
+                                    Exit For
                                 End If
                             End If
 
@@ -190,6 +195,8 @@ Public Class WordDocMaster_DALC
                     If (Result = 0) Then
 
                         WebtelexceptionWordDocMaster.Message = "e"
+                    Else
+                        WebtelexceptionWordDocMaster.Message = "i"
                     End If
 
                 End If
@@ -198,8 +205,8 @@ Public Class WordDocMaster_DALC
             WebtelexceptionWordDocMaster.Message = "e"
             WebtelexceptionWordDocMaster.DatabaseError = ex.Message
         Finally
-            ' Nothing in this method sets "i", so it commits only when the caller's Message was
-            ' already "i" on entry.
+            ' Message is "i" only when rows were deleted or the caller's Message was already "i"
+            ' and the delete did not run; anything else rolls back.
             If WebtelexceptionWordDocMaster.Message = "i" Then
                 con.Commit()
             Else
