@@ -28,7 +28,7 @@ Public Class XMLData_DALC
     ''' <summary>
     ''' Sends three pairs: the tblComp query keyed by CompID, then "*" with AuditorName, then
     ''' "Letter" with AuditorRemarks. Returns what GetDataSet builds, or the empty DataSet made at
-    ''' declaration when Open returns False or the empty Catch swallows an exception.
+    ''' declaration when Open returns False. Exceptions are passed on to the caller.
     ''' </summary>
     Public Function GetData() As System.Data.DataSet
 
@@ -71,6 +71,7 @@ Public Class XMLData_DALC
 
             End If
         Catch ex As Exception
+            Throw
         Finally
             ' Close is called whether or not Open succeeded, because it sits in Finally. Its
             ' Boolean result is not acted on.
@@ -79,7 +80,7 @@ Public Class XMLData_DALC
             _objOleDbConClass = Nothing
 
         End Try
-        ' Exceptions never reach the caller, so a failed read and an empty result both come back
+        ' Exceptions reach the caller, while a failed open and an empty result both come back
         ' as a DataSet.
         Return _RetDataSet
     End Function
@@ -284,6 +285,7 @@ Public Class XMLData_DALC
 
             End If
         Catch ex As Exception
+            Throw
         Finally
             Dim _stat As Boolean = _objOleDbConClass.Close()
             objOleDbCommand = Nothing
@@ -477,6 +479,7 @@ Public Class XMLData_DALC
 
             End If
         Catch ex As Exception
+            Throw
         Finally
             Dim _stat As Boolean = _objOleDbConClass.Close()
             objOleDbCommand = Nothing
@@ -628,41 +631,41 @@ Public Class XMLData_DALC
                 ' Each tblcomp_opt query selects a single column and is paired with "", so no
                 ' column name accompanies it. The block below changes only the column and, in
                 ' places, the section code.
-                _intFirst = _SelectColNames.Add("select AGMDate from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select AGMDate from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select EGMDate1 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select EGMDate1 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select ShortFormBalInAGM from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select ShortFormBalInAGM from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select EGMDate2 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _SelectColNames.Add("select EGMDate2 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select EGMDate3 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _SelectColNames.Add("select EGMDate3 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select EGMDate4 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select EGMDate4 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select EGMDate5 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select EGMDate5 from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select ActualAGMDate from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select ActualAGMDate from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select ReasonForNoAGMToday from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _intFirst = _SelectColNames.Add("select ReasonForNoAGMToday from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select ReasonForNotSubmissionDR from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92'" & FYear)
+                _SelectColNames.Add("select ReasonForNotSubmissionDR from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '92' and fyear=" & FYear)
                 _FilterColNames.Add("")
                 ' Only this query uses section '94'. The following ones switch to '27' and then to
                 ' '97', so the queries stay grouped by section.
-                _intFirst = _SelectColNames.Add("select NoticeForAGMSubject from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '94'" & FYear)
+                _intFirst = _SelectColNames.Add("select NoticeForAGMSubject from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '94' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select GroupName from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '27'" & FYear)
+                _SelectColNames.Add("select GroupName from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '27' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select ResultOfTheGroup from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '27'" & FYear)
+                _intFirst = _SelectColNames.Add("select ResultOfTheGroup from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '27' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select RelatedPartyDesc from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97'" & FYear)
+                _SelectColNames.Add("select RelatedPartyDesc from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select RelatedNameOfParty from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97'" & FYear)
+                _SelectColNames.Add("select RelatedNameOfParty from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97' and fyear=" & FYear)
                 _FilterColNames.Add("")
-                _intFirst = _SelectColNames.Add("select RelatedSalientTerms from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97'" & FYear)
+                _intFirst = _SelectColNames.Add("select RelatedSalientTerms from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97' and fyear=" & FYear)
                 _intFirst = _FilterColNames.Add("")
-                _SelectColNames.Add("select RelatedDurationOfContractWith from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97'" & FYear)
+                _SelectColNames.Add("select RelatedDurationOfContractWith from tblcomp_opt WHERE compid = " & "@CompID" & " and tag_section = '97' and fyear=" & FYear)
                 _FilterColNames.Add("")
 
                 objOleDbCommand.CommandType = System.Data.CommandType.Text
@@ -673,6 +676,7 @@ Public Class XMLData_DALC
 
             End If
         Catch ex As Exception
+            Throw
         Finally
             ' Closes the company-file connection on every path, including when Open returned
             ' False.
@@ -686,8 +690,8 @@ Public Class XMLData_DALC
 
     ''' <summary>
     ''' Reads the firm's name, address, taluka and district from tblOrganisation through the
-    ''' DBOrganisation database rather than the company file in pv_ConnStr. Like the other methods,
-    ''' it returns an empty DataSet on any failure.
+    ''' DBOrganisation database rather than the company file in pv_ConnStr. It returns an empty
+    ''' DataSet on any failure.
     ''' </summary>
     Public Function GetData_fromorgnigation(ByVal Fyear As Integer) As System.Data.DataSet
 
