@@ -37,8 +37,8 @@ Public Class XmlStructureMas_DALC
     ''' <remarks></remarks>  
     Public Function GetData_XmlStructure_Form23AC() As DataSet
         ' The DataSet is created before the Try so the method always has one to return. When
-        ' con.Open is False, or GetDataSet throws, the caller gets a DataSet with no tables, so
-        ' callers should check Tables.Count before indexing into it.
+        ' con.Open is False, the caller gets a DataSet with no tables, so callers should check
+        ' Tables.Count before indexing into it. An exception from GetDataSet reaches the caller.
         Dim xmlds1 As New DataSet
         ' The command stays Nothing when the connection does not open. The Finally block only
         ' assigns Nothing to it again, so no member of it is used on that path.
@@ -76,7 +76,7 @@ Public Class XmlStructureMas_DALC
             End If
 
         Catch ex As Exception
-
+            Throw
         Finally
             Dim bolClose As Boolean
             ' Close runs on every path, including after a False Open or a thrown GetDataSet, so
@@ -88,8 +88,8 @@ Public Class XmlStructureMas_DALC
             con = Nothing
         End Try
 
-        ' An exception raised inside the Try is swallowed by the empty Catch. A failed query
-        ' therefore reaches the caller only as a DataSet that lacks the expected table.
+        ' An exception raised inside the Try is passed on to the caller once Finally has closed
+        ' the connection.
         Return xmlds1
 
     End Function
@@ -115,8 +115,8 @@ Public Class XmlStructureMas_DALC
 
                 ' Fyear is joined into the table name with &. For example, 2015 gives "from
                 ' MasterDetail_23AC_2015 ". The value is not checked, so 0 produces
-                ' MasterDetail_23AC_0. If the query for such a name throws, the Catch leaves the
-                ' empty DataSet to be returned.
+                ' MasterDetail_23AC_0. If the query for such a name throws, the exception reaches
+                ' the caller.
                 ' The 23ACA XML layout, under the name the XML writer reads.
                 arrtbl.Add("select * from xmlstructure_mas")
                 arrcol.Add("xmlstructure_mas")
@@ -133,7 +133,7 @@ Public Class XmlStructureMas_DALC
             End If
 
         Catch ex As Exception
-
+            Throw
         Finally
 
             ' Same closing step as the other methods, written as a plain call that discards the
@@ -348,7 +348,7 @@ Public Class XmlStructureMas_DALC
                 ' every single quote doubled so it stays inside the string literal. For example,
                 ' Fyear 2016 and BSType " A'B " give "from MasterDetail_2016 where Templatetype =
                 ' 'A''B'". If BSType is Nothing, Trim throws NullReferenceException inside the
-                ' Try, and the empty DataSet is returned. Only seven columns are read here,
+                ' Try, and that exception reaches the caller. Only seven columns are read here,
                 ' without SchemeName and MasterNamespace.
                 arrtbl.Add("select Elementname, Attibutes, Children, Mandatory, DataType, WidthPattern, SrNo from MasterDetail_" & Fyear & " where Templatetype = '" & BSType.Trim().Replace("'", "''") & "'")
 
@@ -363,6 +363,7 @@ Public Class XmlStructureMas_DALC
             End If
 
         Catch ex As Exception
+            Throw
 
         Finally
 
