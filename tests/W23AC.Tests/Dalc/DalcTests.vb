@@ -167,5 +167,17 @@ Namespace Dalc
             Assert.Contains("ShareIncreaseDecrease_Gone", webex.DatabaseError)
             Assert.Equal(0, ReadRows().Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub DeletingABoardRecordThatCommitsReportsTrue()
+            ' frm_MGT7_NewOrUpdate shows "deleted successfully" only on True.
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into Board_Master (IsActive) Values ('1')", webex))
+            Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into Board_Board (IsActive, MasterId) Values ('1', 1)", webex))
+
+            Assert.True(m_Remote.DeletePCRecord1(1, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.True(New BoardMaster_DALC(CompId).CheckRecordExist("Select Count(*) From Board_Master Where IsActive='0'", webex))
+            Assert.False(m_Remote.DeletePCRecord1(99, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
     End Class
 End Namespace
