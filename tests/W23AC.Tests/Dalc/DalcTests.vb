@@ -179,5 +179,46 @@ Namespace Dalc
             Assert.True(New BoardMaster_DALC(CompId).CheckRecordExist("Select Count(*) From Board_Master Where IsActive='0'", webex))
             Assert.False(m_Remote.DeletePCRecord1(99, CompId, BrasatiaException.BrasatiaException.getNewObject()))
         End Sub
+
+        ''' <summary>How many rows the company database gives for sql.</summary>
+        Private Shared Function Count(ByVal sql As String) As Integer
+            Return XmlImport.XmlJobsTests.Rows(sql).Rows.Count
+        End Function
+
+        <Fact>
+        Public Sub FootNoteSaveReportsTheCommittedSave()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim note As New FootNotes With {.ElementName = "Revenue", .FootNoteData = "Sales of goods", .FYear = 2023}
+            Assert.True(m_Remote.FootNote_Insert(New ArrayList From {note}, CompId, webex))
+            Assert.Equal("success", webex.Message)
+            Assert.Equal(1, Count("SELECT * FROM tbl_FootNotes"))
+        End Sub
+
+        <Fact>
+        Public Sub Form17DeleteRemovesAHeaderWithItsDetailRows()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim header As New Form17_2 With {.ID = 0, .FrmType = "CHG4", .FromYear = "2023", .ToYear = "2023"}
+            Dim detail As New Form17 With {.ID = 0, .ElementName = "BCIN", .DataInput = "U12345MH2010PTC123456"}
+            Dim id As Integer = m_Remote.Form17_Insert(New ArrayList From {detail}, New ArrayList From {header}, CompId, webex)
+            Assert.True(id > 0)
+            Assert.Equal(1, Count("SELECT * FROM tbl_Form17 WHERE FlagN1 = " & id))
+
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(m_Remote.Form17_DeleteRec(id, CompId, webex))
+            Assert.Equal(0, Count("SELECT * FROM tbl_Form17_2"))
+            Assert.Equal(0, Count("SELECT * FROM tbl_Form17"))
+        End Sub
+
+        <Fact>
+        Public Sub Form5DeleteRemovesAHeaderThatHasNoDetailRows()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim id As Integer = m_Remote.Form5_Insert(New ArrayList, New ArrayList From {New Form5_2 With {.ID = 0, .FrmType = "SH7"}}, CompId, webex)
+            Assert.True(id > 0)
+            Assert.Equal(1, Count("SELECT * FROM Form5_2"))
+
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(m_Remote.Form5_DeleteRec(id, CompId, webex))
+            Assert.Equal(0, Count("SELECT * FROM Form5_2"))
+        End Sub
     End Class
 End Namespace
