@@ -220,5 +220,29 @@ Namespace Dalc
             Assert.True(m_Remote.Form5_DeleteRec(id, CompId, webex))
             Assert.Equal(0, Count("SELECT * FROM Form5_2"))
         End Sub
+
+        <Fact>
+        Public Sub Form8MasterWithoutRowsIsSavedThenDeletedWithTrue()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim id As Integer = m_Remote.Form8_Insert(New ArrayList, New ArrayList From {New Form8_2 With {.FrmType = "CHG1"}}, New ArrayList, New ArrayList, CompId, webex)
+            Assert.Equal("Success", webex.Message)
+            Assert.Equal(1, Count("select * from Form8_2 where ID=" & id))
+
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(m_Remote.Form8_DeleteRec(id, CompId, webex))
+            Assert.Equal("Success", webex.Message)
+            Assert.Equal(0, Count("select * from Form8_2 where ID=" & id))
+        End Sub
+
+        <Fact>
+        Public Sub Dpt3ReturnWithoutDetailOrDepositRowsIsDeletedWithTrue()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into Master_Form_DPT3 (Fyear) Values (2020)", webex))
+            Dim id As Integer = CInt(XmlImport.XmlJobsTests.Rows("select max(Id) from Master_Form_DPT3").Rows(0)(0))
+
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(m_Remote.FormDPT3_DALC_DeleteRec(id, CompId, webex))
+            Assert.Equal(0, Count("select * from Master_Form_DPT3"))
+        End Sub
     End Class
 End Namespace
