@@ -244,5 +244,36 @@ Namespace Dalc
             Assert.True(m_Remote.FormDPT3_DALC_DeleteRec(id, CompId, webex))
             Assert.Equal(0, Count("select * from Master_Form_DPT3"))
         End Sub
+
+        ''' <summary>Writes one register row per name and returns the Ids the register lists.</summary>
+        Private Function SaveRegisterRows(ByVal table As String, ByVal column As String, ByVal names() As String) As ArrayList
+            For Each name As String In names
+                Assert.True(New BaseDALC(CompId).Delete("Insert Into " & table & " (" & column & ") Values ('" & name & "')", BrasatiaException.BrasatiaException.getNewObject()))
+            Next
+            Return New ArrayList(RegisterIds(table))
+        End Function
+
+        Private Function RegisterIds(ByVal table As String) As Integer()
+            Dim ds As DataSet = If(table = "tbl_RegisterMBP_3", m_Remote.GetData_MBP_3(0, 0, CompId), m_Remote.GetData_Form_MBP(0, 0, CompId))
+            Return ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Id"))).ToArray()
+        End Function
+
+        <Fact>
+        Public Sub MbpRegisterDeleteOfSavedRowsReportsSuccess()
+            ' As Frm_MBPExcel1 deletes the selected sheet rows.
+            Dim ids As ArrayList = SaveRegisterRows("tbl_RegisterMBP", "Person_Name", {"N Shah", "P Rao"})
+            Assert.True(m_Remote.Form_Mbp_DALC_DeleteRecEx(ids, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.Empty(RegisterIds("tbl_RegisterMBP"))
+        End Sub
+
+        <Fact>
+        Public Sub Mbp3RegisterDeleteCommitsOnlyWhenEveryIdIsDeleted()
+            ' As FrmMBP_3Excel deletes the selected sheet rows.
+            Dim ids As ArrayList = SaveRegisterRows("tbl_RegisterMBP_3", "NamePerson", {"N Shah", "P Rao"})
+            Dim gone As Integer = CInt(ids(0))
+            Assert.True(m_Remote.Form_MBP_3_DALC_DeleteRecEX(New ArrayList({gone}), CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.False(m_Remote.Form_MBP_3_DALC_DeleteRecEX(New ArrayList({gone, ids(1)}), CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.Equal({CInt(ids(1))}, RegisterIds("tbl_RegisterMBP_3"))
+        End Sub
     End Class
 End Namespace
