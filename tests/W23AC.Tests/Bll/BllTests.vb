@@ -60,6 +60,19 @@ Namespace Bll
         End Sub
 
         <Fact>
+        Public Sub ProductGroupSavedAsAddProductGroupDoesIsReportedSaved()
+            Dim bll As New ProductMaster_BLL
+            bll.Data_ProductMas.ProductGroupCode = "PG"
+            bll.Data_ProductMas.ProductGroupName = "Paper goods"
+            bll.Data_ProductMas.FlagN1 = 2
+            bll.Data_ProductMas.FlagC1 = "Y"
+            bll.AddLogin()
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(bll.Insert(ex), Why(ex))
+            Assert.True(New ProductMaster_BLL().CheckProductExist("PG", "Paper goods"))
+        End Sub
+
+        <Fact>
         Public Sub DirectorSavedAsFrmDirectorMasDoesIsReadBackWithItsAddress()
             Dim bll As New W23ACBLL.DirectorMaster
             bll.Data_DirectMaster.DIN = "01234567"
