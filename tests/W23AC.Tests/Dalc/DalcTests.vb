@@ -275,5 +275,15 @@ Namespace Dalc
             Assert.False(m_Remote.Form_MBP_3_DALC_DeleteRecEX(New ArrayList({gone, ids(1)}), CompId, BrasatiaException.BrasatiaException.getNewObject()))
             Assert.Equal({CInt(ids(1))}, RegisterIds("tbl_RegisterMBP_3"))
         End Sub
+
+        <Fact>
+        Public Sub WordDocumentDeleteWithAFreshHolderRemovesIt()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New BaseDALC(CompId).Delete("Insert Into CmTxDo (DocName, DOCID) Values ('Notice', 5)", webex))
+            ' As Frm_worddoc deletes: a fresh holder, whose Message is empty.
+            Assert.True(m_Remote.WordDocMaster_DeleteDocument(5, BrasatiaException.BrasatiaException.getNewObject(), CompId))
+            Dim ds As DataSet = New BaseDALC(CompId).GetData(New Dictionary(Of String, String) From {{"CmTxDo", "select * from CmTxDo"}}, webex)
+            Assert.Equal(0, ds.Tables("CmTxDo").Rows.Count)
+        End Sub
     End Class
 End Namespace
