@@ -53,10 +53,10 @@ Public Class LoginPWSetting_DALC
         Dim con As New ConClass(m_DBConnection)
         Dim LoginPWSetting As W23ACEntity.LoginPWSetting
         Dim bLoginPWInsertStatus As Boolean = False
+        m_BrasatiaException = webexception
         Try
             If con.Open Then
                 If con.BeginTransaction Then
-                    m_BrasatiaException = webexception
                     Dim id As Integer
                     ' For Each casts each element to LoginPWSetting. An element of another type
                     ' throws here and lands in the Catch, which marks the whole save as failed.
@@ -80,6 +80,8 @@ Public Class LoginPWSetting_DALC
                                 Else
                                     m_BrasatiaException.Message = DBConstants.DB_FAILURE
                                 End If
+                            Else
+                                m_BrasatiaException.Message = DBConstants.DB_FAILURE
                             End If
                         End If
                         ' Checked after every row, so no further statement runs once one has
