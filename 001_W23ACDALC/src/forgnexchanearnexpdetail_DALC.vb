@@ -59,11 +59,11 @@ Public Class forgnexchanearnexpdetail_DALC
         Dim objCmd As OleDbCommand
         Dim objForgn As Forgnexchanearnexpdetail
         Dim blnIsEmployeeExist As Boolean = False
+        objEx = webexception
         Try
             If objConClass.Open Then
                 With objConClass
                     If .BeginTransaction Then
-                        objEx = webexception
                         Dim iTempCounter As Integer
                         Dim enum_forgn As IEnumerator = alist_fornexchange.GetEnumerator
                         iTempCounter = 0
@@ -93,6 +93,8 @@ Public Class forgnexchanearnexpdetail_DALC
                                     Else
                                         objEx.Message = "Failure"
                                     End If
+                                Else
+                                    objEx.Message = "Failure"
                                 End If
 
 
