@@ -72,6 +72,7 @@ Public Class AuditorMaster
         Dim audaddr As AuditorAddress
 
         ret = False
+        objWebException = webexception
         Try
             ' j is the read position in the list and moves forward one item per insert. The loop
             ' counter i only limits the number of groups.
@@ -85,7 +86,6 @@ Public Class AuditorMaster
                             auditmast = alist_AuditMaster.Item(j)
                             j = j + 1
                         End If
-                        objWebException = webexception
                         OleDbCmd = New OleDbCommand
                         If DatabaseSetup.GetInsertQuery(auditmast, OleDbCmd, "AuditorMaster") Then
                             If objConnection.ExecuteNonQuery(OleDbCmd) > 0 Then
@@ -154,6 +154,9 @@ Public Class AuditorMaster
                                 objWebException.Message = Convert.ToString("DBERR")
                                 Exit For
                             End If
+                        Else
+                            objWebException.Message = Convert.ToString("DBERR")
+                            Exit For
                         End If
                     Next
                 Else
@@ -162,10 +165,9 @@ Public Class AuditorMaster
                 End If
             End If
         Catch ex As Exception
+            objWebException.Message = Convert.ToString("DBERR")
         Finally
-            ' Exceptions are caught without touching Message, so the decision rests on the last
-            ' status written. A group that throws midway leaves the previous group's DBOK, and
-            ' that would still commit.
+            ' An exception sets DBERR, so a group that throws midway rolls back the whole batch.
             If objWebException.Message = "DBOK" Then
                 ret = objConnection.Commit()
             Else
@@ -311,12 +313,12 @@ Public Class AuditorMaster
         Dim addr As W23ACEntity.Address
         Dim ret As Boolean
         ret = False
+        objWebException = webexception
 
         Try
             If objConnection.Open Then
                 If objConnection.BeginTransaction Then
                     aud = alist_Auditor.Item(0)
-                    objWebException = webexception
                     OleDbCmd = New OleDbCommand
                     'For Update function
                     If DatabaseSetup.GetUpdateQuery(aud, OleDbCmd, "AuditorMaster") Then
@@ -332,6 +334,8 @@ Public Class AuditorMaster
                                 Else
                                     objWebException.Message = Convert.ToString("DBERR")
                                 End If
+                            Else
+                                objWebException.Message = Convert.ToString("DBERR")
                             End If
                         Else
                             objWebException.Message = Convert.ToString("DBERR")
@@ -347,9 +351,9 @@ Public Class AuditorMaster
             End If
 
         Catch ex As Exception
+            objWebException.Message = Convert.ToString("DBERR")
         Finally
-            ' Commits only when both updates reported rows. Exceptions are swallowed without
-            ' setting Message, so the Message from before the failure decides the outcome.
+            ' Commits only when both updates reported rows. An exception sets DBERR and rolls back.
             If objWebException.Message = "DBOK" Then
                 ret = objConnection.Commit()
             Else
