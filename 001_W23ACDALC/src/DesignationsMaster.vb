@@ -164,6 +164,7 @@ Public Class DesignationsMaster : Implements IDisposable
         Dim ObjCmd As OleDbCommand
         Dim objcon As New ConClass(DatabaseSetup.DBOrganisation)
         Dim status As Boolean = False
+        ex = webexception
 
         Try
             If objcon.Open Then
@@ -174,7 +175,6 @@ Public Class DesignationsMaster : Implements IDisposable
                     ' From here on the outcome is carried by Message. Finally commits only when
                     ' Message reads "Success", which is why every failing branch below sets
                     ' "Failure".
-                    ex = webexception
                     ObjCmd = New OleDbCommand
                     ' The Boolean from DatabaseSetup.GetInsertQuery gates the execute; when it is
                     ' False nothing runs and the result is recorded as Failure.
@@ -197,7 +197,7 @@ Public Class DesignationsMaster : Implements IDisposable
                 ex.Message = "Failure"
             End If
         Catch ex As Exception
-
+            Me.ex.Message = "Failure"
         Finally
             ' The commit decision reads Message; a committed insert reports True.
             If ex.Message = "Success" Then
@@ -310,6 +310,7 @@ Public Class DesignationsMaster : Implements IDisposable
         Dim ObjCmd As OleDbCommand
         Dim objcon As New ConClass(DatabaseSetup.DBOrganisation)
         Dim status As Boolean = False
+        ex = webexception
 
         Try
             If objcon.Open Then
@@ -317,7 +318,6 @@ Public Class DesignationsMaster : Implements IDisposable
                     ' As in InsertDesig, only the first element is used and it must be a
                     ' DesignationMas.
                     OBjComp = CType(alist_Desig.Item(0), DesignationMas)
-                    ex = webexception
                     ObjCmd = New OleDbCommand
 
                     ' If GetUpdateQuery returns False, or the command affects zero rows, Message
@@ -339,7 +339,7 @@ Public Class DesignationsMaster : Implements IDisposable
                 ex.Message = "Failure"
             End If
         Catch ex As Exception
-
+            Me.ex.Message = "Failure"
 
         Finally
             If ex.Message = "Success" Then
