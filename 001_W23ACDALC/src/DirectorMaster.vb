@@ -75,12 +75,12 @@ Public Class DirectorMaster
         Dim DirectAddress As DirectorAddress
         Dim AddressD As Address
         Dim status As Boolean = False
+        ' The caller's object carries the running result; each director sets its Message to
+        ' RecordInserted or RecordNotInserted.
+        Me.webexception = webexception
         Try
             If objConnect.Open Then
                 If objConnect.BeginTransaction Then
-                    ' From here the caller's object carries the running result; each director
-                    ' sets its Message to RecordInserted or RecordNotInserted.
-                    Me.webexception = webexception
                     Dim i As Integer = 0
                     ' Each director takes three inserts in a fixed order: the DirectorMast
                     ' row, then its Address row, then the DirectorAddress link. The link comes
@@ -130,6 +130,8 @@ Public Class DirectorMaster
                             Else
                                 Me.webexception.Message = Messages.RecordNotInserted
                             End If
+                        Else
+                            Me.webexception.Message = Messages.RecordNotInserted
                         End If
 
                         ' Stops at the first failed director. Rows already written for earlier
@@ -143,6 +145,8 @@ Public Class DirectorMaster
                 Else
                     Me.webexception.Message = Messages.RecordNotInserted
                 End If
+            Else
+                Me.webexception.Message = Messages.RecordNotInserted
             End If
         Catch ex As Exception
             ' Any exception lands here, including a list that is too short for Item(i); the
@@ -182,11 +186,11 @@ Public Class DirectorMaster
         Dim DirectAddress As DirCorrespAdd
         Dim AddressD As Address
         Dim status As Boolean = False
+        Me.webexception = webexception
 
         Try
             If objConnect.Open Then
                 If objConnect.BeginTransaction Then
-                    Me.webexception = webexception
                     Dim i As Integer = 0
                     ' Writes the DirecorAddDetail row first, then its Address row, then the
                     ' DirCorrespAdd link that carries both new keys.
@@ -234,6 +238,8 @@ Public Class DirectorMaster
                             Else
                                 Me.webexception.Message = Messages.RecordNotInserted
                             End If
+                        Else
+                            Me.webexception.Message = Messages.RecordNotInserted
                         End If
 
                         ' Leaves the loop on the first failure, so the Finally block rolls
@@ -246,6 +252,8 @@ Public Class DirectorMaster
                 Else
                     Me.webexception.Message = Messages.RecordNotInserted
                 End If
+            Else
+                Me.webexception.Message = Messages.RecordNotInserted
             End If
         Catch ex As Exception
             Me.webexception.Message = Messages.RecordNotInserted
@@ -623,13 +631,12 @@ Public Class DirectorMaster
         Dim DirectMaster As DirectorMas
         Dim AddressD As Address
         Dim status As Boolean = False
+        Me.webexception = webexception
         Try
             If objConnect.Open Then
                 If objConnect.BeginTransaction Then
 
                     DirectMaster = alist_Director(0)
-
-                    Me.webexception = webexception
 
                     cmdUpdate = New OleDb.OleDbCommand
                     ' The DirectorMast row is updated first, and the Address row is updated
@@ -649,6 +656,8 @@ Public Class DirectorMaster
                                 Else
                                     Me.webexception.Message = Messages.RecordNotInserted
                                 End If
+                            Else
+                                Me.webexception.Message = Messages.RecordNotInserted
                             End If
                         Else
                             Me.webexception.Message = Messages.RecordNotInserted
@@ -663,6 +672,7 @@ Public Class DirectorMaster
                 Me.webexception.Message = Messages.RecordNotInserted
             End If
         Catch ex As Exception
+            Me.webexception.Message = Messages.RecordNotInserted
         Finally
             ' Commits only on RecordInserted; otherwise both updates are rolled back together.
             If Me.webexception.Message = Messages.RecordInserted Then
@@ -692,12 +702,12 @@ Public Class DirectorMaster
         Dim DirectMaster As DirecorAddDetail
         Dim AddressD As Address
         Dim status As Boolean = False
+        Me.webexception = webexception
         Try
             If objConnect.Open Then
                 If objConnect.BeginTransaction Then
 
                     DirectMaster = alist_Director(0)
-                    Me.webexception = webexception
 
                     cmdUpdate = New OleDb.OleDbCommand
                     If DatabaseSetup.GetUpdateQuery(DirectMaster, cmdUpdate, "DirecorAddDetail") Then
@@ -712,6 +722,8 @@ Public Class DirectorMaster
                                 Else
                                     Me.webexception.Message = Messages.RecordNotInserted
                                 End If
+                            Else
+                                Me.webexception.Message = Messages.RecordNotInserted
                             End If
                         Else
                             Me.webexception.Message = Messages.RecordNotInserted
@@ -727,6 +739,7 @@ Public Class DirectorMaster
                 Me.webexception.Message = Messages.RecordNotInserted
             End If
         Catch ex As Exception
+            Me.webexception.Message = Messages.RecordNotInserted
         Finally
             ' Both rows are committed only if the address update reported RecordInserted; any
             ' other Message rolls back the detail row as well.
