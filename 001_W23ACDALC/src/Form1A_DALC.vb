@@ -106,6 +106,7 @@ Public Class Form1A_DALC
         Dim frm1A_Promoter As New Form1A_Promoter
         Dim frm1A_ProDir As New Form1A_ProposedDirector
         Dim frm1A_tbl2 As New Form1A_tbl2
+        myWebException = webexception
         Try
             ' If the connection does not open, the Else sets ErrorInOperation and Finally rolls
             ' back and returns 0.
@@ -116,9 +117,6 @@ Public Class Form1A_DALC
                     retval = 0
                     retvalSub = 0
                     Dim blnInsert As Boolean = True
-                    ' From here on every status write goes through the field, and the Finally
-                    ' block reads that same field.
-                    myWebException = webexception
                     Dim numrowaffectMainTbl As Integer
                     Dim numrowaffectsub As Integer
                     Dim numrowaffectsub2 As Integer
