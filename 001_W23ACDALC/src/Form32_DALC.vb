@@ -88,6 +88,9 @@ Public Class Form32_DALC
         ' ID of the director detail row just inserted; it becomes FlagN1 on that director's
         ' other-entity rows.
         Dim l_New_Inserted_ID_Other As Integer
+        ' Failures are written to the caller's object through this field, also when the
+        ' connection or the transaction does not open.
+        gw_exception = webexception
         Try
             If objConn.Open Then
 
@@ -97,8 +100,6 @@ Public Class Form32_DALC
                     GoTo labelErr
                 End If
 
-                ' From here on, failures are written to the caller's object through this field.
-                gw_exception = webexception
                 ' The detail enumerators are created once, before the main loop, so the first main
                 ' record processed uses up all the director and non-director rows and any later
                 ' main record sees none.
@@ -210,6 +211,7 @@ Public Class Form32_DALC
                                                     ' rollback.
                                                     If (lresult <= Constants.LNG_ZERO) Then
                                                         gw_exception.Message = BrasatiaException.Constants.flagFailure
+                                                        GoTo labelErr
                                                     End If
                                                 Else
                                                     'Insert case'
@@ -982,31 +984,31 @@ labelErr:
 
             If objConn.Open Then
 
-                ' Each delete runs only if the step before it passed its row-count check, so the
-                ' main record is removed last, after its child rows.
+                ' The child deletes run whether or not the form has such rows, and the main
+                ' record is removed last; it alone must remove a row for the delete to commit.
                 If objConn.BeginTransaction = True Then
                     cDeleteForm32_DirDtls = New OleDbCommand()
                     cDeleteForm32_DirDtls.CommandType = CommandType.Text
                     ' All four deletes use the same integer ID appended to a different prefix.
                     cDeleteForm32_DirDtls.CommandText = DALC.Constants.DeleteRecord_DirDtls_0 & id
                     lresult = objConn.ExecuteNonQuery(cDeleteForm32_DirDtls)
-                    If (lresult > Constants.LNG_ZERO) Then
+                    If (lresult >= Constants.LNG_ZERO) Then
                         cDeleteForm32_NonDirDtls = New OleDbCommand()
                         cDeleteForm32_NonDirDtls.CommandType = CommandType.Text
                         cDeleteForm32_NonDirDtls.CommandText = DALC.Constants.DeleteRecord_NonDirDtls_0 & id
                         lresult = objConn.ExecuteNonQuery(cDeleteForm32_NonDirDtls)
-                        If (lresult > Constants.LNG_ZERO) Then
+                        If (lresult >= Constants.LNG_ZERO) Then
                             cDeleteForm32_OthEntities = New OleDbCommand()
                             cDeleteForm32_OthEntities.CommandType = CommandType.Text
                             cDeleteForm32_OthEntities.CommandText = DALC.Constants.DeleteRecord_OthEntities_0 & id
                             lresult = objConn.ExecuteNonQuery(cDeleteForm32_OthEntities)
-                            If (lresult = Constants.LNG_ZERO) Then
+                            If (lresult >= Constants.LNG_ZERO) Then
 
                                 cDeleteForm32 = New OleDbCommand()
                                 cDeleteForm32.CommandType = CommandType.Text
                                 cDeleteForm32.CommandText = DALC.Constants.DeleteRecord_0 & id
                                 lresult = objConn.ExecuteNonQuery(cDeleteForm32)
-                                If lresult = Constants.LNG_ZERO Then
+                                If lresult > Constants.LNG_ZERO Then
                                     gw_exception.Message = BrasatiaException.Constants.flagSuccessful
                                 Else
                                     gw_exception.Message = BrasatiaException.Constants.flagFailure
@@ -1028,8 +1030,8 @@ labelErr:
             ' connection is closed.
             If gw_exception.Message = BrasatiaException.Constants.flagSuccessful Then
                 Dim blDel As Boolean = objConn.Commit
-            Else
                 DeleteRec = Constants.BOL_TRUE
+            Else
                 Dim blDel As Boolean = objConn.RollBack
             End If
             Dim bReturn As Boolean = objConn.Close()
