@@ -192,6 +192,7 @@ Public Class FormADT_1_DALC
                                                                         Exit For
                                                                     End If
                                                                 Next
+                                                                If webtelexp.Message = BrasatiaException.CommonException.DbError Then Exit For
                                                             End If
                                                         Else
                                                             webtelexp.Message = BrasatiaException.CommonException.DbError
@@ -316,6 +317,7 @@ Public Class FormADT_1_DALC
                                                                         Exit For
                                                                     End If
                                                                 Next
+                                                                If webtelexp.Message = BrasatiaException.CommonException.DbError Then Exit For
                                                             End If
                                                         Else
                                                             webtelexp.Message = BrasatiaException.CommonException.DbError
@@ -371,6 +373,7 @@ Public Class FormADT_1_DALC
                                                                             Exit For
                                                                         End If
                                                                     Next
+                                                                    If webtelexp.Message = BrasatiaException.CommonException.DbError Then Exit For
                                                                 End If
 
                                                             Else
@@ -728,21 +731,20 @@ Public Class FormADT_1_DALC
                             ' One command object is reused, with only its CommandText changed
                             ' between the four deletes of master, form, auditor and tenure rows.
                             query.CommandText = "Delete From MasterFormADT_1 where Id=" + id.ToString
-                            ' Each delete must remove at least one row before the next one runs. A
-                            ' filing with no form, auditor or tenure rows therefore never reaches
-                            ' RecordDeleted and is rolled back.
+                            ' The master delete must remove a row; the form, auditor and tenure
+                            ' deletes then run whether or not the filing has such rows.
                             If objcon.ExecuteNonQuery(query) > 0 Then
                                 query.CommandType = CommandType.Text
                                 query.CommandText = "Delete From FormADT_1 where MasterRecID=" + id.ToString
-                                If objcon.ExecuteNonQuery(query) > 0 Then
+                                If objcon.ExecuteNonQuery(query) >= 0 Then
 
                                     query.CommandType = CommandType.Text
                                     query.CommandText = "Delete From ADT1_AuditorDetails where MasterID=" + id.ToString
-                                    If objcon.ExecuteNonQuery(query) > 0 Then
+                                    If objcon.ExecuteNonQuery(query) >= 0 Then
 
                                         query.CommandType = CommandType.Text
                                         query.CommandText = "Delete From AudTenureDetaisADT1 where MasterID=" + id.ToString
-                                        If objcon.ExecuteNonQuery(query) > 0 Then
+                                        If objcon.ExecuteNonQuery(query) >= 0 Then
                                             ' RecordDeleted is set only after all four deletes
                                             ' have removed rows, and it is the only value that
                                             ' leads to a commit.
