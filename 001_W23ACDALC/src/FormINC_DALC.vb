@@ -556,10 +556,14 @@ Public Class FormINC_DALC
                                                 ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                             End If
 
+                                        Else
+                                            ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                         End If
                                     Else
                                         ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                     End If
+                                Else
+                                    ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                 End If
                             Else
                                 ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
@@ -580,6 +584,7 @@ Public Class FormINC_DALC
 
 
         Catch ex As Exception
+            Me.ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
         Finally
 
             ' Inside the Catch above, the name ex refers to the caught exception. Here it again
@@ -650,6 +655,8 @@ Public Class FormINC_DALC
                                     Else
                                         ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                     End If
+                                Else
+                                    ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                                 End If
                             Else
                                 ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
@@ -668,6 +675,7 @@ Public Class FormINC_DALC
             End If
 
         Catch ex As Exception
+            Me.ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
         Finally
 
             ' The commit or rollback choice reads the field's Message, not the exception caught
@@ -745,11 +753,14 @@ Public Class FormINC_DALC
                     ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                 End If
 
+            Else
+                ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
             End If
         Catch ex As Exception
+            Me.ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
         Finally
-            ' With an empty list, or when Open fails, this call sets no Message, so the value
-            ' already in the passed object decides commit or rollback.
+            ' With an empty list this call sets no Message, so the value already in the
+            ' passed object decides commit or rollback.
             If ex.Message = BrasatiaException.BrasatiaExceptionMsg.USER_REGD_SUCCESS Then
                 Connection.Commit()
             Else
@@ -779,7 +790,7 @@ Public Class FormINC_DALC
             If Connection.Open Then
                 If Connection.BeginTransaction Then
                     ' Each element must be a Tbl_dirothInforMation; another type throws and the
-                    ' transaction is not committed unless Message already held success.
+                    ' transaction is rolled back.
                     For Each DateAddDetailsobj In alist_Company
                         ComObj = New OleDbCommand
                         ' Id 0 is inserted and any other Id is updated.
@@ -818,8 +829,11 @@ Public Class FormINC_DALC
                     ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
                 End If
 
+            Else
+                ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
             End If
         Catch ex As Exception
+            Me.ex.Message = BrasatiaException.BrasatiaExceptionMsg.FAILED
         Finally
             ' Commit only when the last row written succeeded.
             If ex.Message = BrasatiaException.BrasatiaExceptionMsg.USER_REGD_SUCCESS Then
