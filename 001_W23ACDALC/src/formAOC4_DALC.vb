@@ -59,13 +59,13 @@ Public Class formAOC4_DALC
         Dim Ex As Aoc4Party
         Dim Ext As AocPartyTras
         Dim isInserted As Boolean = False
+        webEx = webexception
         Try
             ' If Open or BeginTransaction returns False, no rows are written. The Finally
             ' block still runs and chooses between Commit and RollBack from whatever Message
             ' holds.
             If conObj.Open Then
                 If conObj.BeginTransaction() Then
-                    webEx = webexception
                     ' Lists are written in a fixed order: Form_AOC4 rows first, then
                     ' Frm_AOC4Ex, Aoc4Party and AocPartyTras. These are the tables that
                     ' GetData joins by financial year and id.
