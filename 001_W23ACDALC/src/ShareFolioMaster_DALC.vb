@@ -555,11 +555,11 @@ Public Class SharecapitalDetail_Dalc : Implements IDisposable
         Dim retval As Boolean = False
         Dim ocmd As OleDbCommand
         Dim captdetail As W23ACEntity.ShareCapitaldetail
+        webex = webexception
         Try
 
             If cn.Open Then
                 If (cn.BeginTransaction) Then
-                    webex = webexception
                     Dim n As Integer
                     n = 0
                     For Each captdetail In alist_Sharecaptl
