@@ -108,6 +108,7 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim new_ID As Long = 0
 
+        lc_webexception = webexception
         Try
             If obj_mem_conobj.Open() Then
                 If (obj_mem_conobj.BeginTransaction()) Then
@@ -115,9 +116,6 @@ Public Class WordUtility_DALC
                     ' InvalidCastException for any other type, and Catch turns that into
                     ' MSG_ROW_INSERTFAILED and a rollback.
                     lc_templatemas = CType(alist_Template.Item(0), W23ACEntity.TemplateMas)
-                    ' From here on the Finally block tests this object's Message to decide
-                    ' between Commit and RollBack.
-                    lc_webexception = webexception
                     lc_objcmd = New OleDbCommand
 
                     ' An ID of 0 marks a template that has not been stored yet. Any other
@@ -454,12 +452,12 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
 
                 If (obj_mem_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
                     ' For Each casts each element to TempNodeData. An element of another type
                     ' throws, is caught, and rolls back the items already applied.
@@ -603,12 +601,12 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
 
                 If (obj_mem_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
                     For Each lc_TemplateNodeData In alist_TemplateNode
 
@@ -755,13 +753,12 @@ Public Class WordUtility_DALC
         ' Holds the key of the most recently inserted node whose TagType is "Tag". It starts
         ' at 0, so the first Tag node in the list gets ParentID 0.
         Dim templ_nodeID As Long = 0
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
                 If (obj_mem_conobj.BeginTransaction()) Then
-                    lc_webexception = webexception
 
                     templ_masID = CType(alist_Template.Item(0), W23ACEntity.TemplateMas)
-                    lc_webexception = webexception
                     lc_objcmd = New OleDbCommand
                     If (templ_masID.ID = 0) Then
                         If (DatabaseSetup.GetInsertQuery(templ_masID, lc_objcmd, "TemplateMas")) Then
@@ -918,12 +915,12 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_comp_conobj.Open()) Then
 
                 If (obj_comp_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
                     For Each lc_NodeTagData In alist_TemplateNodeData
 
@@ -1032,12 +1029,12 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
 
                 If (obj_mem_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
                     For Each lc_NodeTagData In alist_TemplateNodeData
 
@@ -1199,6 +1196,7 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim new_ID As Long = 0
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
                 If (obj_mem_conobj.BeginTransaction()) Then
@@ -1206,7 +1204,6 @@ Public Class WordUtility_DALC
                     ' The list must hold a ResolutionTypeMas at index 0. Any other type
                     ' throws, and the call ends in rollback.
                     lc_resolutionmas = CType(alist_Template.Item(0), W23ACEntity.ResolutionTypeMas)
-                    lc_webexception = webexception
                     lc_objcmd = New OleDbCommand
 
                     If (lc_resolutionmas.ID = 0) Then
@@ -1413,12 +1410,12 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim new_ID As Long = 0
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
                 If (obj_mem_conobj.BeginTransaction()) Then
 
                     lc_resolutionMas = CType(alist_ResolutionMas.Item(0), W23ACEntity.ResolutionMas)
-                    lc_webexception = webexception
                     lc_objcmd = New OleDbCommand
 
                     If (lc_resolutionMas.ID = 0) Then
@@ -1660,11 +1657,11 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
                 If (obj_mem_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
 
                     For Each lc_FormatSettingMas In alist_FormatSettingMas
@@ -1843,11 +1840,11 @@ Public Class WordUtility_DALC
         Dim lc_objcmd As OleDbCommand
         Dim bool_ret As Boolean = False
 
+        lc_webexception = webexception
         Try
             If (obj_mem_conobj.Open()) Then
                 If (obj_mem_conobj.BeginTransaction()) Then
 
-                    lc_webexception = webexception
 
                     For Each lc_DesignerMas In alist_DesignerMas
 
