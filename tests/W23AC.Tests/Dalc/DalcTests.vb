@@ -285,5 +285,15 @@ Namespace Dalc
             Dim ds As DataSet = New BaseDALC(CompId).GetData(New Dictionary(Of String, String) From {{"CmTxDo", "select * from CmTxDo"}}, webex)
             Assert.Equal(0, ds.Tables("CmTxDo").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub Form32DeleteRemovesTheFormOnceAndSaysSo()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into Form32 (B_ID) Values (0)", webex))
+
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.True(m_Remote.Form32_DALC_DeleteRec(1, CompId, webex))
+            Assert.False(m_Remote.Form32_DALC_DeleteRec(1, CompId, webex))
+        End Sub
     End Class
 End Namespace
