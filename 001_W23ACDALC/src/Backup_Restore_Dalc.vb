@@ -254,7 +254,7 @@ Public Class Backup_Restore_Dalc
                 Dim login As W23ACEntity.Login
                 Dim loginasse As W23ACEntity.AsseesseeLogin
                 ' ArrayList items are Object and are converted implicitly, so a wrong type at an
-                ' index throws InvalidCastException into the empty Catch.
+                ' index throws InvalidCastException into the Catch.
                 company = alist_Assessee(0)
                 refuid = company.ID
                 cmd = New OleDbCommand
@@ -309,9 +309,10 @@ Public Class Backup_Restore_Dalc
                 webex.Message = W23ACIC.CommonMessages.Err_5
             End If
         Catch ex As Exception
+            webex.Message = W23ACIC.CommonMessages.Err_5
         Finally
-            ' Commit or rollback depends only on the message, because exceptions are swallowed
-            ' above. Any path that never reaches Err_1 ends in rollback.
+            ' Commit or rollback depends only on the message, which an exception above sets to
+            ' Err_5. Any path that never reaches Err_1 ends in rollback.
             If webex.Message = W23ACIC.CommonMessages.Err_1 Then
                 ' Copies companyID\<old ID>.mdb to StartupPath\<new ID>.mdb, overwriting any
                 ' existing file; a backup of company 3 inserted as ID 7 becomes 7.mdb. The copy
