@@ -45,7 +45,9 @@ Public Class AOC4_SBN_Dalc
                             Exit For
                         End If
                     Next
+                Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
                 End If
+            Else : errBrasaTiaEx.Message = EnumErrorMessage.M3
             End If
         Catch ex As Exception
             errBrasaTiaEx.Message = EnumErrorMessage.M3
