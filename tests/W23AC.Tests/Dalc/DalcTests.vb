@@ -180,6 +180,16 @@ Namespace Dalc
             Assert.False(m_Remote.DeletePCRecord1(99, CompId, BrasatiaException.BrasatiaException.getNewObject()))
         End Sub
 
+        <Fact>
+        Public Sub Chg7DeleteOfASavedChargeReportsTrueAndOfAMissingOneFalse()
+            ' FormCHG7 rebuilds its grid and says "deleted" only on True.
+            Assert.True(New BoardMaster_DALC(CompId).Delete("Insert Into CHG_7 (Name) Values ('State Bank')", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim id As Integer = CInt(XmlImport.XmlJobsTests.Rows("select max(Id) from CHG_7").Rows(0)(0))
+            Assert.True(m_Remote.Form_CHG7_DALC_DeleteRec(id, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.Equal(0, Count("select * from CHG_7"))
+            Assert.False(m_Remote.Form_CHG7_DALC_DeleteRec(id, CompId, BrasatiaException.BrasatiaException.getNewObject()))
+        End Sub
+
         ''' <summary>How many rows the company database gives for sql.</summary>
         Private Shared Function Count(ByVal sql As String) As Integer
             Return XmlImport.XmlJobsTests.Rows(sql).Rows.Count
