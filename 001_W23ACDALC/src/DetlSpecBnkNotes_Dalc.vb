@@ -56,9 +56,9 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
 
 
         Try
+            ex = webexception
             If objcon.Open Then
                 If (objcon.BeginTransaction) Then
-                    ex = webexception
 
                     For Each ObjDetSplBankNotes In alist_DetlSpecBnkNotes
                         TempStuff = True
@@ -111,7 +111,7 @@ Public Class DetlSpecBnkNotes_Dalc : Implements IDisposable
         Finally
             ' For an empty list, commit or rollback depends on the Message the passed object
             ' already carried.
-            If ex IsNot Nothing AndAlso ex.Message = "Success" Then
+            If ex.Message = "Success" Then
                 objcon.Commit()
                 status = True
             Else
