@@ -56,9 +56,9 @@ Public Class ApplcantFolio_MBP1_BLL : Inherits bll_UtilFunction
 Insert:
         Try
             ' A new remote object is created on every pass, including each jump back to the label.
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             Insert = _objRemote.ApplcantFolio_DALC_Insert(_listEntity, webex, compId)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             ' On a lost connection, Retry repeats the call. Any other answer opens the exit
             ' prompt, where No also repeats the call and every other answer exits the application.
@@ -80,9 +80,12 @@ Insert:
             ' The answer to the error message is stored, and the Cancel check below decides
             ' whether to try again.
             _DlgResult = ShowMessageError(ex, "ApplcantFolio_MBP1_BLL.Insert.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
-        ' Reached after success or a shown error. Because _DlgResult is a field, this check reads
-        ' whatever answer it last held, and Cancel sends control back to the label.
+        ' Reached after success or a shown error. _DlgResult is cleared on each pass, so this check
+        ' reads the answer given on this pass, and Cancel sends control back to the label.
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo Insert
     End Function
 
@@ -93,9 +96,9 @@ Insert:
     Public Function GetDataList(ByVal compId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
 GetDataList:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             GetDataList = _objRemote.ApplcantFolio_DALC_GetDataList(compId, webex)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             _DlgResult = ShowMessageSrvConn()
             If _DlgResult = Windows.Forms.DialogResult.Retry Then
@@ -111,6 +114,9 @@ GetDataList:
             End If
         Catch ex As Exception
             _DlgResult = ShowMessageError(ex, "ApplcantFolio_MBP1_BLL.GetDataList.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo GetDataList
     End Function
@@ -122,9 +128,9 @@ GetDataList:
     Public Function GetApplicantFolio_FrmDb(ByVal prmApplicantMastId As String, ByVal prmAuthCapMastId As Integer, ByVal compId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As String
 GetApplicantFolio_FrmDb:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             GetApplicantFolio_FrmDb = _objRemote.ApplcantFolio_DALC_GetApplicantFolio_FrmDb(prmApplicantMastId, prmAuthCapMastId, compId, webex)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             _DlgResult = ShowMessageSrvConn()
             If _DlgResult = Windows.Forms.DialogResult.Retry Then
@@ -140,6 +146,9 @@ GetApplicantFolio_FrmDb:
             End If
         Catch ex As Exception
             _DlgResult = ShowMessageError(ex, "ApplcantFolio_MBP1_BLL.GetApplicantFolio_FrmDb.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo GetApplicantFolio_FrmDb
     End Function
