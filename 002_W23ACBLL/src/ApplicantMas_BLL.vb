@@ -5,8 +5,8 @@ Imports W23ACDALC
 Public Class ApplicantMas_BLL : Inherits bll_UtilFunction
 
     ''' <summary>
-    ''' Last answer from the message boxes. It is a field, so the Cancel check at the end of each
-    ''' database method reads a value that persists across calls.
+    ''' Last answer from the message boxes. It is cleared at the start of each attempt, so the Cancel
+    ''' check at the end of each database method reads the answer given on that attempt.
     ''' </summary>
     Private _DlgResult As DialogResult
     Private _BrasatiaEx As BrasatiaException.BrasatiaException
@@ -69,10 +69,10 @@ Public Class ApplicantMas_BLL : Inherits bll_UtilFunction
     Public Function Insert(ByRef webex As BrasatiaException.BrasatiaException, ByVal compId As Integer) As Boolean
 Insert:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             ' A new remote object is created on each attempt, including retries through the label.
             _objRemote = New GetRemotClassObject
             Insert = _objRemote.ApplicantMaster_DALC_Insert(_listEntity, webex, compId)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             ' On a lost connection, Retry repeats the call. Otherwise the exit prompt decides
             ' whether to try again or close the application.
@@ -94,6 +94,9 @@ Insert:
             ' The answer to the error dialog is kept so that the check below can repeat the call
             ' on Cancel.
             _DlgResult = ShowMessageError(ex, "ApplicantMas_BLL.Insert.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         ' Cancel from the last dialog jumps back to the label to retry. Any other answer lets the
         ' function return whatever value it holds.
@@ -106,9 +109,9 @@ Insert:
     Public Function GetDatalist(ByVal compId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
 GetDatalist:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             GetDatalist = _objRemote.ApplicantMaster_DALC_GetDataList(compId, webex)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             _DlgResult = ShowMessageSrvConn()
             If _DlgResult = Windows.Forms.DialogResult.Retry Then
@@ -124,6 +127,9 @@ GetDatalist:
             End If
         Catch ex As Exception
             _DlgResult = ShowMessageError(ex, "ApplicantMas_BLL.GetDataList.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo GetDatalist
     End Function
@@ -134,9 +140,9 @@ GetDatalist:
     Public Function GetDatalistTranfer(ByVal compId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
 GetDatalistTranfer:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             GetDatalistTranfer = _objRemote.ApplicantMaster_DALC_GetDataListTransfer(compId, webex)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             _DlgResult = ShowMessageSrvConn()
             If _DlgResult = Windows.Forms.DialogResult.Retry Then
@@ -152,6 +158,9 @@ GetDatalistTranfer:
             End If
         Catch ex As Exception
             _DlgResult = ShowMessageError(ex, "ApplicantMas_BLL.GetDataListTranfer.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo GetDatalistTranfer
     End Function
@@ -163,9 +172,9 @@ GetDatalistTranfer:
     Public Function GetDataListByMasterId(ByVal prmmstrId As Integer, ByVal compId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As DataSet
 GetDataListByMasterId:
         Try
+            _DlgResult = Windows.Forms.DialogResult.None
             _objRemote = New GetRemotClassObject
             GetDataListByMasterId = _objRemote.ApplicantMaster_DALC_GetDataListByMasterId(prmmstrId, compId, webex)
-            _objRemote.Dispose()
         Catch errSC As System.Net.Sockets.SocketException
             _DlgResult = ShowMessageSrvConn()
             If _DlgResult = Windows.Forms.DialogResult.Retry Then
@@ -181,6 +190,9 @@ GetDataListByMasterId:
             End If
         Catch ex As Exception
             _DlgResult = ShowMessageError(ex, "ApplicantMas_BLL.GetDataList.01")
+        Finally
+            If _objRemote IsNot Nothing Then _objRemote.Dispose()
+            _objRemote = Nothing
         End Try
         If _DlgResult = Windows.Forms.DialogResult.Cancel Then GoTo GetDataListByMasterId
     End Function
