@@ -57,7 +57,6 @@ Public Class AuditorComment_BLL
             Try
                 ObjDS = New GetRemotClassObject
                 result = ObjDS.AuditorComment_Insert(ListOfAuditorCmt, CompId, webexception)
-                ObjDS.Dispose()
                 Exit Do
 
             Catch login_ex As SocketException
@@ -77,6 +76,9 @@ Public Class AuditorComment_BLL
                 ' The error dialog's answer is stored, so that reply decides whether the insert is
                 ' tried again.
                 DialogRes = ShowMessageError(ex, i1)
+            Finally
+                If ObjDS IsNot Nothing Then ObjDS.Dispose()
+                ObjDS = Nothing
             End Try
 
         Loop Until DialogRes <> Windows.Forms.DialogResult.Retry
@@ -91,12 +93,12 @@ Public Class AuditorComment_BLL
         GetData = New DataSet
         Do
 
+            Dim ObjRemote As GetRemotClassObject = Nothing
             Try
                 ' Uses a local object, so the shared ObjDS field is left alone.
-                Dim ObjRemote As GetRemotClassObject = New GetRemotClassObject
+                ObjRemote = New GetRemotClassObject
                 GetData = ObjRemote.AuditorComment_DALC_GetData(FYear, FrmType, Compid)
 
-                ObjRemote.Dispose()
                 Exit Do
             Catch login_ex As SocketException
                 DialogRes = ShowMessageSrvConn()
@@ -116,10 +118,12 @@ Public Class AuditorComment_BLL
 
             Catch ex As Exception
 
-                ' The answer is not stored, so whether the fetch is retried depends on the value
-                ' DialogRes already holds.
-                ShowMessageError(ex, i38)
+                ' The error dialog's answer is stored, so that reply decides whether the fetch is
+                ' tried again.
+                DialogRes = ShowMessageError(ex, i38)
 
+            Finally
+                If ObjRemote IsNot Nothing Then ObjRemote.Dispose()
             End Try
         Loop Until DialogRes <> System.Windows.Forms.DialogResult.Retry
 
@@ -137,7 +141,6 @@ Public Class AuditorComment_BLL
                 ObjDS = New GetRemotClassObject
                 result = ObjDS.AuditorComment_DALC_DeleteRec(frmType, CompID)
 
-                ObjDS.Dispose()
                 Exit Do
             Catch login_ex As SocketException
                 DialogRes = ShowMessageSrvConn()
@@ -153,7 +156,10 @@ Public Class AuditorComment_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, i52)
+                DialogRes = ShowMessageError(ex, i52)
+            Finally
+                If ObjDS IsNot Nothing Then ObjDS.Dispose()
+                ObjDS = Nothing
             End Try
         Loop Until DialogRes <> Windows.Forms.DialogResult.Retry
         Return result
