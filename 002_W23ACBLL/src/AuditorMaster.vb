@@ -59,8 +59,13 @@ Partial Public Class AuditorMaster
                 ' AuditorMaster, the exception thrown here goes to the general catch below.
                 If CheckDisplayName(CompId) = False Then
                     dataObjClass = New GetRemotClassObject
-                    Insert = dataObjClass.Auditorlist_Insert(arrData, CompId, webexception)
-                    dataObjClass.Dispose()
+                    Try
+                        Insert = dataObjClass.Auditorlist_Insert(arrData, CompId, webexception)
+                    Finally
+                        dataObjClass.Dispose()
+                    End Try
+                Else
+                    webexception = Me.webexception
                 End If
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
@@ -103,8 +108,11 @@ Partial Public Class AuditorMaster
         Do
             Try
                 dataObjClass = New W23ACDALC.GetRemotClassObject
-                CheckAuditorExist = dataObjClass.AuditorList_CheckAuditorExist(DisplayName, Compid)
-                dataObjClass.Dispose()
+                Try
+                    CheckAuditorExist = dataObjClass.AuditorList_CheckAuditorExist(DisplayName, Compid)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -131,8 +139,11 @@ Partial Public Class AuditorMaster
             Try
                 Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
-                dsAuditor = objGetRemotClassObject.AuditorList_GetAuditorData(CompId)
-                objGetRemotClassObject.Dispose()
+                Try
+                    dsAuditor = objGetRemotClassObject.AuditorList_GetAuditorData(CompId)
+                Finally
+                    objGetRemotClassObject.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -160,8 +171,11 @@ Partial Public Class AuditorMaster
             Try
                 Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
-                dsAuditor = objGetRemotClassObject.AuditorList_GetDetail(Audit_ID, CompId)
-                objGetRemotClassObject.Dispose()
+                Try
+                    dsAuditor = objGetRemotClassObject.AuditorList_GetDetail(Audit_ID, CompId)
+                Finally
+                    objGetRemotClassObject.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -174,7 +188,7 @@ Partial Public Class AuditorMaster
                     End If
                 End If
             Catch ex As System.Exception
-                ShowMessageError(ex, FormatDataReadExMsg())
+                returnValue = ShowMessageError(ex, FormatDataReadExMsg())
             End Try
         Loop While returnValue = Windows.Forms.DialogResult.Cancel
         Return dsAuditor
@@ -188,8 +202,13 @@ Partial Public Class AuditorMaster
             Try
                 If CheckAuditDisplayName(CompId) = False Then
                     dataObjClass = New GetRemotClassObject
-                    Update = dataObjClass.AuditorList_Update(arrData, CompId, webexception)
-                    dataObjClass.Dispose()
+                    Try
+                        Update = dataObjClass.AuditorList_Update(arrData, CompId, webexception)
+                    Finally
+                        dataObjClass.Dispose()
+                    End Try
+                Else
+                    webexception = Me.webexception
                 End If
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
@@ -230,8 +249,11 @@ Partial Public Class AuditorMaster
         Do
             Try
                 dataObjClass = New W23ACDALC.GetRemotClassObject
-                CheckAuditDnameExist = dataObjClass.AuditorList_CheckDnameExist(DisplayName, ID, Compid)
-                dataObjClass.Dispose()
+                Try
+                    CheckAuditDnameExist = dataObjClass.AuditorList_CheckDnameExist(DisplayName, ID, Compid)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -256,8 +278,11 @@ Partial Public Class AuditorMaster
         Do
             Try
                 dataObjClass = New W23ACDALC.GetRemotClassObject
-                DeleteRec = dataObjClass.AuditorList_DeleteRec(ID, CompID)
-                dataObjClass.Dispose()
+                Try
+                    DeleteRec = dataObjClass.AuditorList_DeleteRec(ID, CompID)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -284,8 +309,11 @@ Partial Public Class AuditorMaster
             Try
                 Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
-                dsAuditor = objGetRemotClassObject.AuditorList_GetAllAuditorDetail(CompId)
-                objGetRemotClassObject.Dispose()
+                Try
+                    dsAuditor = objGetRemotClassObject.AuditorList_GetAllAuditorDetail(CompId)
+                Finally
+                    objGetRemotClassObject.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
