@@ -63,8 +63,11 @@ Public Class AuthCapital_BLL
         Do
             Try
                 dataObjClass = New W23ACDALC.GetRemotClassObject
-                Insert = dataObjClass.AuthCapital_DALC_Insert(arrAuthcapialMaster, webex, compId)
-                dataObjClass.Dispose()
+                Try
+                    Insert = dataObjClass.AuthCapital_DALC_Insert(arrAuthcapialMaster, webex, compId)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -90,8 +93,11 @@ Public Class AuthCapital_BLL
         Do
             Try
                 dataObjClass = New GetRemotClassObject
-                GetDataList = dataObjClass.AuthcapialMaster_DALC_GetDataList(compId, webex)
-                dataObjClass.Dispose()
+                Try
+                    GetDataList = dataObjClass.AuthcapialMaster_DALC_GetDataList(compId, webex)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -117,8 +123,11 @@ Public Class AuthCapital_BLL
         Do
             Try
                 dataObjClass = New GetRemotClassObject
-                IsExistShareCategory = dataObjClass.AuthcapialMaster_DALC_IsExistShareCategory(ShareCategory, Id, compId, webex)
-                dataObjClass.Dispose()
+                Try
+                    IsExistShareCategory = dataObjClass.AuthcapialMaster_DALC_IsExistShareCategory(ShareCategory, Id, compId, webex)
+                Finally
+                    dataObjClass.Dispose()
+                End Try
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
