@@ -35,7 +35,6 @@ Public Class AutofillDetail_BLL
             Try
                 dataObjClass = New W23ACDALC.GetRemotClassObject
                 Insert = dataObjClass.Autofill_Insert(arrData, CompId, webexception)
-                dataObjClass.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 ' Cancel from this prompt retries. Yes and then Yes on the exit prompt stops with
@@ -51,6 +50,9 @@ Public Class AutofillDetail_BLL
                 End If
             Catch ex As System.Exception
                 returnValue = ShowMessageError(ex, FormatDbExptnMsg(0, "Insert"))
+            Finally
+                If dataObjClass IsNot Nothing Then dataObjClass.Dispose()
+                dataObjClass = Nothing
             End Try
         Loop While returnValue = Windows.Forms.DialogResult.Cancel
     End Function
@@ -59,11 +61,10 @@ Public Class AutofillDetail_BLL
         ' This empty set is what the method returns when the read fails and is not retried.
         Dim dsAutoFill As New DataSet
         Do
+            Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 dsAutoFill = objGetRemotClassObject.Autofill_DALC_GetData(Compid)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -77,23 +78,24 @@ Public Class AutofillDetail_BLL
                 End If
             Catch ex As System.Exception
                 returnValue = ShowMessageError(ex, FormatDataReadExMsg())
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While returnValue = Windows.Forms.DialogResult.Cancel
         Return dsAutoFill
     End Function
 
     Public Function IsRecordSaved(ByVal Compid As Integer) As Boolean
-        ' Starts at True, so when the check fails and the user does not retry, the method reports
-        ' the record as saved. For example, a SocketException answered Yes and then Yes returns
-        ' True.
+        ' Starts at False, so when the check fails and the user does not retry, the method reports
+        ' the record as not saved. For example, a SocketException answered Yes and then Yes returns
+        ' False.
         Dim blResult As Boolean
-        blResult = True
+        blResult = False
         Do
+            Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As W23ACDALC.GetRemotClassObject
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 blResult = objGetRemotClassObject.Autofill_IsRecordSaved(Compid)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 returnValue = ShowMessageSrvConn()
@@ -107,6 +109,8 @@ Public Class AutofillDetail_BLL
                 End If
             Catch ex As System.Exception
                 returnValue = ShowMessageError(ex, FormatDataReadExMsg())
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While returnValue = Windows.Forms.DialogResult.Cancel
         Return blResult
