@@ -19,7 +19,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
     ''' </summary>
     Private blnrespo As DialogResult
     ''' <summary>
-    ''' Recreated on every attempt and disposed after a successful call, so no remote object is kept
+    ''' Recreated on every attempt and disposed when the attempt ends, so no remote object is kept
     ''' between calls.
     ''' </summary>
     Private GetRemotClassObject As W23ACDALC.GetRemotClassObject
@@ -86,6 +86,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 InsertAssesse = GetRemotClassObject.AssesseeInsert(Arr_DataCollect, webexeption)
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -101,6 +102,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Insert Into Assesse")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -115,6 +119,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 GetTempDataAssessee = GetRemotClassObject.GetTempDataAssessee(Path)
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -128,6 +133,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Get Temp Data Assessee")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -138,6 +146,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 GetDataCompanyList = GetRemotClassObject.BackUp_GetDataCompanyList()
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -151,6 +160,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "BackUp_Bll GetDataCompanyList")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -161,6 +173,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 UpdateDatabase_Assessee = GetRemotClassObject.UpdateDatabase_Assessee(Id)
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -174,6 +187,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "BackUp_Bll UPdate Database ")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -187,6 +203,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 DeleteComp_Assessee = GetRemotClassObject.DeleteComp_Assessee(Id)
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -200,6 +217,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Delete Company")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -210,6 +230,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 LoadRestorecompany = GetRemotClassObject.LoadRestorecompany()
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -223,6 +244,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Load Rstrore company")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -237,6 +261,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 RestoreCompany = GetRemotClassObject.LoadRestorecompany()
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -250,6 +275,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -264,6 +292,7 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 RestoreDeletedComp = GetRemotClassObject.RestoreDeletedComp_Assessee(Id)
                 GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -277,6 +306,9 @@ Public Class BackUp_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Restore Deleted Company")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
