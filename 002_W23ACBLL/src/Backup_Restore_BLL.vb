@@ -62,7 +62,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 InsertDbAssesse = GetRemotClassObject.DBAssesseeInsert(Arr_DataCollect, webexeption)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -76,6 +75,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Connection  time out")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -89,7 +91,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 ServerBackupData = GetRemotClassObject.GetServerBackup_DALC(ht, ErrMsg)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -104,6 +105,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "ServerBackupData")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -118,7 +122,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Get_Dbbackupzip = GetRemotClassObject.GetServerBackup_DALC(Success, ErrMsg)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -132,6 +135,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Connection  time out")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -159,9 +165,11 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 Dim MyfileStr As New IO.BinaryWriter(IO.File.Open(Application.StartupPath & "\DbBackup\DbBackup.zip", IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite))
                 ' Writes the whole array in one call; the writer is closed next so the data is in
                 ' the file before its attributes change.
-                MyfileStr.Write(bbData)
-
-                MyfileStr.Close()
+                Try
+                    MyfileStr.Write(bbData)
+                Finally
+                    MyfileStr.Close()
+                End Try
                 MyfileStr = Nothing
                 MyfileStr = Nothing
                 ''''After Writing the File we have to set the Attribute of the file to hidden so that it will not be deleted by the user by accident.
@@ -185,7 +193,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 TransferBytedatatoServer = GetRemotClassObject.TransferbyteData_DALC(bytedata, dbfilename)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -199,6 +206,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Copy to server")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -211,7 +221,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 UpdateDatabase_Assessee = GetRemotClassObject.DBUpdateDatabase(Id)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch S1 As Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -225,6 +234,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "BackUp_Bll UPdate Database ")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
@@ -237,7 +249,6 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
             Try
                 GetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 CreateTempDb = GetRemotClassObject.CreateTempDb_DALC(path)
-                GetRemotClassObject.Dispose()
                 Exit Do
             Catch ex1 As System.Net.Sockets.SocketException
                 blnrespo = ShowMessageSrvConn()
@@ -251,6 +262,9 @@ Public Class Backup_Restore_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 blnrespo = ShowMessageError(ex, "Creating tempdatabase")
+            Finally
+                If GetRemotClassObject IsNot Nothing Then GetRemotClassObject.Dispose()
+                GetRemotClassObject = Nothing
             End Try
         Loop While blnrespo = MsgBoxResult.Retry
     End Function
