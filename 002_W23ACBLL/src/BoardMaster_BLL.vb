@@ -56,7 +56,6 @@ Public Class BoardMaster_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 Insert = _GetRemotObjDalc.FormBoard_DALC_Insert(_DB, webex, compId)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -73,6 +72,12 @@ Public Class BoardMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Insert BoardMaster_BLL")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then
+                    _GetRemotObjDalc.Dispose()
+                    _GetRemotObjDalc = Nothing
+                End If
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -103,6 +108,11 @@ Public Class BoardMaster_BLL
             ds = _GetRemotObjDalc.GetRecord_BoardndMember(mdl_UpdateId, compId, webex)
         Catch ex As Exception
             webex.Message = ex.Message
+        Finally
+            If _GetRemotObjDalc IsNot Nothing Then
+                _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
+            End If
         End Try
         Return ds
     End Function
@@ -150,7 +160,6 @@ Public Class BoardMaster_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 GetRecord1 = _GetRemotObjDalc.GetRecordBoard(compId, Fyear)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -167,6 +176,12 @@ Public Class BoardMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Get BoardMaster Record_CompanyBLL")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then
+                    _GetRemotObjDalc.Dispose()
+                    _GetRemotObjDalc = Nothing
+                End If
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -178,7 +193,6 @@ Public Class BoardMaster_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 GetRecordNew = _GetRemotObjDalc.GetRecordBoardNew(compId, Fyear)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -195,6 +209,12 @@ Public Class BoardMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Get BoardMasterNew Record_CompanyBLL")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then
+                    _GetRemotObjDalc.Dispose()
+                    _GetRemotObjDalc = Nothing
+                End If
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -205,7 +225,6 @@ Public Class BoardMaster_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 DeletePCRecord = _GetRemotObjDalc.DeletePCRecord1(id, compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -222,6 +241,12 @@ Public Class BoardMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Delete PC BoardMaster Record_CompanyBLL")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then
+                    _GetRemotObjDalc.Dispose()
+                    _GetRemotObjDalc = Nothing
+                End If
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
