@@ -110,7 +110,6 @@ Public Class BoardMeeting_Word_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 Insert = _GetRemotObjDalc.BoardMeeting_Word_DALC_Insert(_Dal, webex, compId)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -127,6 +126,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Insert BoardMeeting_Word_BLL")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -138,7 +141,6 @@ Public Class BoardMeeting_Word_BLL
                 GetBD_Data = Nothing
                 _GetRemotObjDalc = New GetRemotClassObject
                 GetBD_Data = _GetRemotObjDalc.BoardMeeting_Word_DALC_GetDBData(MasterId, compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
 
             Catch socketerror As Net.Sockets.SocketException
@@ -156,6 +158,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "List Data")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -167,7 +173,6 @@ Public Class BoardMeeting_Word_BLL
                 GetBD_DataMee = Nothing
                 _GetRemotObjDalc = New GetRemotClassObject
                 GetBD_DataMee = _GetRemotObjDalc.BoardMeeting_Word_DALC_GetDBDataMee(compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -184,6 +189,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "List Data")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -196,7 +205,6 @@ Public Class BoardMeeting_Word_BLL
                 IsData = True
                 _GetRemotObjDalc = New GetRemotClassObject
                 IsData = _GetRemotObjDalc.BoardMeeting_Word_DALC_IsData(Condition, compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
 
             Catch socketerror As Net.Sockets.SocketException
@@ -214,6 +222,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "List Data")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -226,7 +238,6 @@ Public Class BoardMeeting_Word_BLL
                 GetDb_Data_ForSearch = Nothing
                 _GetRemotObjDalc = New GetRemotClassObject
                 GetDb_Data_ForSearch = _GetRemotObjDalc.BoardMeeting_Word_DALC_GetDBData_ForSearch(Condition, compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -243,6 +254,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "List Data")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -250,12 +265,11 @@ Public Class BoardMeeting_Word_BLL
     Public Function DeleteDb_Data(ByVal Id As Integer, ByRef webex As BrasatiaException.BrasatiaException, ByVal compId As Integer) As Boolean
         Do
             Try
-                ' Because of this preset, the function returns True whenever a non-socket error
+                ' Because of this preset, the function returns False whenever a non-socket error
                 ' happens before the remote result is assigned.
-                DeleteDb_Data = True
+                DeleteDb_Data = False
                 _GetRemotObjDalc = New GetRemotClassObject
                 DeleteDb_Data = _GetRemotObjDalc.BoardMeeting_Word_DALC_DeleteBDData(Id, compId, webex)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -272,6 +286,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "List Data")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -285,7 +303,6 @@ Public Class BoardMeeting_Word_BLL
             Try
                 _GetRemotObjDalc = New GetRemotClassObject
                 CheckSchemaStructure = _GetRemotObjDalc.BoardMeeting_Word_DALC_CheckSchemaStructure(_ListOfEntityType, webex, compId)
-                _GetRemotObjDalc.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -302,6 +319,10 @@ Public Class BoardMeeting_Word_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Check Schema Structure")
+                Exit Do
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
