@@ -8,7 +8,7 @@ Imports W23ACDALC
 ''' Collects CHG_7 entity objects in a list and sends them to the remote data service in one insert,
 ''' and also lists and deletes records for a company through that service. The caller fills
 ''' Data_CHG_7, calls AddFrom_CHG7 for each entry, then calls Insert with the company id. Each
-''' remote call builds a new GetRemotClassObject, disposes it after success, and repeats only while
+''' remote call builds a new GetRemotClassObject, disposes it afterwards, and repeats only while
 ''' msgResult holds Retry. A dropped socket prompts the user, and any answer other than Retry or Yes
 ''' on the two prompts shuts the application.
 ''' </summary>
@@ -47,11 +47,11 @@ Public Class CHG_7_BLL
     Public Function Insert(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Integer
         Do
             Try
+                getObjectDalc = Nothing
                 getObjectDalc = New GetRemotClassObject
                 ' The whole queued list goes to the service in one call, together with the company
                 ' id.
                 Insert = getObjectDalc.insertCHG(CHG_7_List, CompId, webexception)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -70,6 +70,10 @@ Public Class CHG_7_BLL
             Catch ex As Exception
                 ' Other exceptions are reported with SaveErrMsg and leave the result at 0.
                 Me.ShowMessageError(ex, "SaveErrMsg")
+                msgResult = Windows.Forms.DialogResult.No
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -88,7 +92,6 @@ Public Class CHG_7_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 GetData_CHG7 = getObjectDalc.GetData_CHG7(DateFrom, DateTO, compId)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -103,6 +106,10 @@ Public Class CHG_7_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                msgResult = Windows.Forms.DialogResult.No
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
         Return GetData_CHG7
@@ -116,7 +123,6 @@ Public Class CHG_7_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 DeleteRec = getObjectDalc.Form_CHG7_DALC_DeleteRec(Id, CompID, webexception)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -131,6 +137,10 @@ Public Class CHG_7_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                msgResult = Windows.Forms.DialogResult.No
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -142,7 +152,6 @@ Public Class CHG_7_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 DeleteRecEx = getObjectDalc.Form_CHG7_DALC_DeleteRecex(alistId, CompID, webexception)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -157,6 +166,10 @@ Public Class CHG_7_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                msgResult = Windows.Forms.DialogResult.No
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -169,7 +182,6 @@ Public Class CHG_7_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 RecordExit = getObjectDalc.Form_CHG7_DALC_Exit(CompId)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -184,6 +196,10 @@ Public Class CHG_7_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                msgResult = Windows.Forms.DialogResult.No
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
