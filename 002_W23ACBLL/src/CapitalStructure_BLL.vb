@@ -39,6 +39,7 @@ Public Class CapitalStructure_BLL
                 _GetRemotObjDalc = New W23ACDALC.GetRemotClassObject
                 Insert = _GetRemotObjDalc.CapitalStructure_Insert(_Dal, CompId, webexception)
                 _GetRemotObjDalc.Dispose()
+                _GetRemotObjDalc = Nothing
                 Exit Do
 
             Catch socketerror As Net.Sockets.SocketException
@@ -56,6 +57,12 @@ Public Class CapitalStructure_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "CapitalStructureInsert")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _GetRemotObjDalc IsNot Nothing Then
+                    _GetRemotObjDalc.Dispose()
+                    _GetRemotObjDalc = Nothing
+                End If
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
     End Function
@@ -64,10 +71,10 @@ Public Class CapitalStructure_BLL
         ' than Nothing.
         Dim ds As New DataSet
         Do
+            Dim _RemotObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RemotObj As New W23ACDALC.GetRemotClassObject
+                _RemotObj = New W23ACDALC.GetRemotClassObject
                 ds = _RemotObj.CapitalStructure_DALC_GetData(FYear, Compid, _frmtype)
-                _RemotObj.Dispose()
                 Exit Do
             Catch socketerror As Net.Sockets.SocketException
                 da = ShowMessageSrvConn()
@@ -84,6 +91,9 @@ Public Class CapitalStructure_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "CapitalStructureBLL")
+                da = Windows.Forms.DialogResult.None
+            Finally
+                If _RemotObj IsNot Nothing Then _RemotObj.Dispose()
             End Try
         Loop Until da <> Windows.Forms.DialogResult.Retry
         Return ds
