@@ -8,8 +8,8 @@ Imports W23ACDALC
 ''' Queues certificate records and sends them to the remote data service, and also lists, loads and
 ''' deletes certificates through that service. A caller fills Data_Certificate and calls
 ''' AddCertificateList for each record, then calls Insert, which first runs an existence check on
-''' the first queued record. Every remote call creates a new GetRemotClassObject and disposes it on
-''' success. Each call sits in a retry loop driven by the shared msgResult field: a SocketException
+''' the first queued record. Every remote call creates a new GetRemotClassObject and disposes it when
+''' done. Each call sits in a retry loop driven by the shared msgResult field: a SocketException
 ''' asks the user to retry, and declining leads to an exit prompt that can close the application.
 ''' </summary>
 Public Class Certificate_Master_BLL
@@ -58,7 +58,8 @@ Public Class Certificate_Master_BLL
                 If CheckDuplicate() = True Then
                     getObjectDalc = New GetRemotClassObject
                     Insert = getObjectDalc.Certificatelist_Insert(Certificate_List, webexception)
-                    getObjectDalc.Dispose()
+                Else
+                    webexception = WebtellExcept
                 End If
                 Exit Do
             Catch Soke As SocketException
@@ -77,6 +78,10 @@ Public Class Certificate_Master_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                Exit Do
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
 
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -91,7 +96,7 @@ Public Class Certificate_Master_BLL
         If bln_CheckExist = True Then
             WebtellExcept = BrasatiaException.BrasatiaException.getObject
             WebtellExcept.DatabaseError = "DuplicateEntryMsg"
-            CheckDuplicate = True
+            CheckDuplicate = False
         Else
             CheckDuplicate = True
         End If
@@ -108,7 +113,6 @@ Public Class Certificate_Master_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 CheckCertificateExist = getObjectDalc.Certificatelist_CheckExist(DisplayName, Id)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -123,6 +127,10 @@ Public Class Certificate_Master_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                Exit Do
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
 
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -138,10 +146,10 @@ Public Class Certificate_Master_BLL
     Public Function GetData() As DataSet
         Dim ds1 As New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 ds1 = objDalc.Certificatelist_GetDataCertificate
-                objDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -156,6 +164,9 @@ Public Class Certificate_Master_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Exit Do
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
         Return ds1
@@ -167,10 +178,10 @@ Public Class Certificate_Master_BLL
     Public Function Getdetail(ByVal _CertificateId As Int32, ByVal CompId As Integer) As DataSet
         Dim ds1 As New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 ds1 = objDalc.Certificatelist_GetDetail(_CertificateId)
-                objDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -185,6 +196,9 @@ Public Class Certificate_Master_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Exit Do
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
         Return ds1
@@ -198,7 +212,6 @@ Public Class Certificate_Master_BLL
             Try
                 getObjectDalc = New W23ACDALC.GetRemotClassObject()
                 DeleteRec = getObjectDalc.Certificatelist_DeleteRec(ID)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -213,6 +226,10 @@ Public Class Certificate_Master_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                Exit Do
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
