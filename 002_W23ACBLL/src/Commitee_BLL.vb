@@ -73,7 +73,6 @@ Public Class Commitee_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 Insert = getObjectDalc.FormComm_DALC_Insert(Commitee_List, webex, compId)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -91,6 +90,10 @@ Public Class Commitee_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
 
@@ -131,6 +134,9 @@ Public Class Commitee_BLL
             dsCommitteeRecord = getObjectDalc.GetRecord_CommiteeAndMember(mdl_UpdateId, compId, webex)
         Catch Ex As Exception
             webex.Message = Ex.Message
+        Finally
+            If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+            getObjectDalc = Nothing
         End Try
         Return dsCommitteeRecord
     End Function
@@ -182,7 +188,6 @@ Public Class Commitee_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 GetRecord1 = getObjectDalc.GetRecord(compId, Fyear)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -197,6 +202,10 @@ Public Class Commitee_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -211,7 +220,6 @@ Public Class Commitee_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 GetDataBoardMeeting = getObjectDalc.GetDataBoardMeeting(compId)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -226,6 +234,10 @@ Public Class Commitee_BLL
                 End If
             Catch ex As Exception
                 Me.ShowMessageError(ex, "RecRetveMsg")
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -238,7 +250,6 @@ Public Class Commitee_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 GetRecordNew = getObjectDalc.GetRecordNew(compId, Fyear)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -253,6 +264,10 @@ Public Class Commitee_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -267,7 +282,6 @@ Public Class Commitee_BLL
             Try
                 getObjectDalc = New GetRemotClassObject
                 DeletePCRecord = getObjectDalc.DeletePCRecord(id, compId, webex)
-                getObjectDalc.Dispose()
                 Exit Do
             Catch Soke As SocketException
                 msgResult = Me.ShowMessageSrvConn()
@@ -282,6 +296,10 @@ Public Class Commitee_BLL
                 End If
             Catch ex As Exception
                 Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
+                getObjectDalc = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
