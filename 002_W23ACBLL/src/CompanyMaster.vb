@@ -66,7 +66,7 @@ Public Class CompanyMaster
     Dim _DataToSave As New ArrayList
     ''' <summary>
     ''' This data-layer handle is shared by several methods. Each of them creates a new
-    ''' instance, makes one call and disposes it on the success path. Methods that use a local
+    ''' instance, makes one call and disposes it whether or not the call succeeds. Methods that use a local
     ''' handle instead never touch this field.
     ''' </summary>
     Dim _remotObject As W23ACDALC.GetRemotClassObject
@@ -164,7 +164,7 @@ Public Class CompanyMaster
                     isCompanyCreated = _remotObject.Companylist_Insert(_DataToSave, webexception)
                     ' This line runs only if Companylist_Insert returns without throwing. When
                     ' a SocketException occurs, control jumps past it to the catch block.
-                    _remotObject.Dispose()
+                    DisposeRemot(_remotObject)
                 End If
                 ' The success path leaves the loop here, so the _result test at the bottom of
                 ' the loop applies only after an exception.
@@ -194,11 +194,14 @@ Public Class CompanyMaster
 
             Catch ex As Exception
 
-                ' Every other failure ends up here with _result left unchanged, and the error
+                ' Every other failure ends up here, where _result is cleared, and the error
                 ' text shown is err_Insert. A missing item 0, or one that is not a
                 ' CompanyList, reaches this point as an exception thrown by
                 ' CheckExecutionContext.
                 ShowMessageError(ex, webConstants.err_Insert)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             ' The loop continues only while _result is Retry, which on this path was set by
             ' the SocketException handler.
@@ -230,7 +233,7 @@ Public Class CompanyMaster
                     ' the Companylist_Insert call, with the same list and the same
                     ' webexception.
                     isCompanyCreated = _remotObject.Companylist_Insert(_DataToSave, webexception, CompId)
-                    _remotObject.Dispose()
+                    DisposeRemot(_remotObject)
                 End If
                 ' Leaves the loop on success and also when the name check blocked the insert,
                 ' because both paths fall through to this line.
@@ -253,6 +256,9 @@ Public Class CompanyMaster
                 ' Non-socket failures show err_Insert, the same text used by the other
                 ' overload, so the message does not show which overload failed.
                 ShowMessageError(ex, webConstants.err_Insert)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -274,7 +280,7 @@ Public Class CompanyMaster
                 ' A single remote call answers the question. On success the handle is disposed
                 ' and the loop ends on the next lines.
                 isExist = _remotObject.Companylist_CheckOrgDatabaseExist()
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 ' This is the usual server prompt sequence. If the user keeps choosing Retry,
@@ -294,6 +300,9 @@ Public Class CompanyMaster
                 ' The error is shown with err_CheckOrgDatabaseExist, and the method then
                 ' returns its default of False.
                 ShowMessageError(ex, err_CheckOrgDatabaseExist)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -322,7 +331,7 @@ Public Class CompanyMaster
                 ' The set returned by the data layer replaces the empty starter set, so the
                 ' caller receives that object exactly as it was returned.
                 ds_GlobalData = obj_GetRemotClass.Companylist_GetGlobalData()
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -346,6 +355,9 @@ Public Class CompanyMaster
                 ' held at that point, which is the empty starter set if the remote call itself
                 ' threw.
                 ShowMessageError(ex, webConstants.err_GetGlobalData)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -369,7 +381,7 @@ Public Class CompanyMaster
                 ' Companylist_CheckCompanyExist takes no arguments, unlike CheckAssesseeExist,
                 ' which checks one specific display name.
                 Iscomexist = _remotObject.Companylist_CheckCompanyExist()
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -387,6 +399,9 @@ Public Class CompanyMaster
                 ' The failure message uses err_CheckCompanyExist. Iscomexist stays at its
                 ' default of False.
                 ShowMessageError(ex, err_CheckCompanyExist)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -412,7 +427,7 @@ Public Class CompanyMaster
                 ' variable name ds_GlobalData is reused even though this call returns login
                 ' data.
                 ds_GlobalData = obj_GetRemotClass.Companylist_GetDataCompanyLogin()
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -430,9 +445,12 @@ Public Class CompanyMaster
             Catch ex As Exception
 
 
-                ' Shows err_GetDataCompanyLogin before the loop ends, because _result is not
-                ' changed on this path.
+                ' Shows err_GetDataCompanyLogin before the loop ends, because _result is
+                ' cleared on this path.
                 ShowMessageError(ex, err_GetDataCompanyLogin)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -458,7 +476,7 @@ Public Class CompanyMaster
                 ' The single data-layer call that decides what this method returns. No tables
                 ' are merged here, unlike GetCompanydata.
                 ds_GlobalData = obj_GetRemotClass.Companylist_GetDataCompanyDetails()
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -479,6 +497,9 @@ Public Class CompanyMaster
                 ' Shows err_GetDataCompanyDetails. The method then returns either the empty
                 ' starter set or the set already assigned.
                 ShowMessageError(ex, err_GetDataCompanyDetails)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -532,7 +553,7 @@ Public Class CompanyMaster
                 ' DisplayName is sent exactly as given, with no trimming or case change, so
                 ' any matching rule belongs to the data layer.
                 Assesses_Exist = _remotObject.Companylist_CheckAssesseeExist(DisplayName)
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 ' A socket failure here prompts the user before Insert has opened its own
@@ -552,6 +573,9 @@ Public Class CompanyMaster
                 ' Shows err_CheckAssesseeExist and returns False. A caller such as
                 ' CheckExecutionContext then treats the name as free.
                 ShowMessageError(ex, err_CheckAssesseeExist)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -574,7 +598,7 @@ Public Class CompanyMaster
                 ' The same _DataToSave list is sent, including anything queued before an
                 ' earlier Insert on this instance, because nothing here clears it.
                 isCompanyCreated = _remotObject.Companylist_Update(_DataToSave, webexception)
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -591,6 +615,9 @@ Public Class CompanyMaster
                 ' Shows err_Update. The method then returns False, because isCompanyCreated is
                 ' never assigned on this path.
                 ShowMessageError(ex, webConstants.err_Update)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -606,15 +633,15 @@ Public Class CompanyMaster
     ''' </summary>
     Public Function GetCompanydata(ByVal CompId As Integer) As DataSet
         Dim dsComp As New DataSet
+        Dim _remot As W23ACDALC.GetRemotClassObject = Nothing
         While True
             Try
                 Dim dstemp As DataSet
-                Dim _remot As New W23ACDALC.GetRemotClassObject()
+                _remot = New W23ACDALC.GetRemotClassObject()
                 ' The first set fetched becomes the result. The merged tables are appended to
                 ' it, so its existing table names must not clash with theirs.
                 dsComp = _remot.Companylist_GetCompanyData(CompId)
 
-                _remot.Dispose()
                 ' The second fetch supplies the tables that are copied across into dsComp.
                 dstemp = _remot.Companylist_GetCompanyDetail(CompId)
                 If Not dstemp Is Nothing Then
@@ -645,7 +672,7 @@ Public Class CompanyMaster
                         dsComp.AcceptChanges()
                     End If
                 End If
-                _remot.Dispose()
+                DisposeRemot(_remot)
                 Exit While
             Catch ex As SocketException
                 ' A socket failure in either fetch leads to the usual prompt. On Retry both
@@ -665,6 +692,9 @@ Public Class CompanyMaster
                 ' Shows error_GetData. GetDataCompanyDetailWordUtil uses the same text, so the
                 ' message alone does not say which of the two methods failed.
                 ShowMessageError(ex, webConstants.error_GetData)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remot)
             End Try
 
 
@@ -690,7 +720,7 @@ Public Class CompanyMaster
                 _remot = New W23ACDALC.GetRemotClassObject()
                 ' A single call with no arguments supplies the whole result.
                 dsProduct = _remot.Product_GetData()
-                _remot.Dispose()
+                DisposeRemot(_remot)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -706,6 +736,9 @@ Public Class CompanyMaster
             Catch ex As Exception
                 ' The error text shown on failure is err_GetTotalNoOfCompGet.
                 ShowMessageError(ex, webConstants.err_GetTotalNoOfCompGet)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remot)
             End Try
 
 
@@ -730,7 +763,7 @@ Public Class CompanyMaster
                 _remot = New W23ACDALC.GetRemotClassObject()
                 ' CompId is passed through unchanged; this method does not check its range.
                 dsProduct = _remot.Product_GetNoOfSubComp(CompId)
-                _remot.Dispose()
+                DisposeRemot(_remot)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -746,6 +779,9 @@ Public Class CompanyMaster
             Catch ex As Exception
                 ' Shows err_GetNoOfSubComp before the loop ends.
                 ShowMessageError(ex, webConstants.err_GetNoOfSubComp)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remot)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -774,7 +810,7 @@ Public Class CompanyMaster
                     ' This is the only call in the newer-year branch, and its set is returned
                     ' without any change.
                     ds_GenerateXml_Form23AC = obj_GetRemotClass.GetData_GenerateXml_Form23AC(Fyear)
-                    obj_GetRemotClass.Dispose()
+                    DisposeRemot(obj_GetRemotClass)
                     Exit While
                 Catch ex As System.Net.Sockets.SocketException
 
@@ -793,6 +829,9 @@ Public Class CompanyMaster
 
 
                     ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                    _result = DialogResult.None
+                Finally
+                    DisposeRemot(obj_GetRemotClass)
                 End Try
                 If _result <> DialogResult.Retry Then
                     Exit While
@@ -825,7 +864,7 @@ Public Class CompanyMaster
                             ds_GenerateXml_Form23AC.AcceptChanges()
                         End If
                     End If
-                    obj_GetRemotClass.Dispose()
+                    DisposeRemot(obj_GetRemotClass)
                     Exit While
                 Catch ex As System.Net.Sockets.SocketException
 
@@ -846,6 +885,9 @@ Public Class CompanyMaster
 
 
                     ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                    _result = DialogResult.None
+                Finally
+                    DisposeRemot(obj_GetRemotClass)
                 End Try
                 If _result <> DialogResult.Retry Then
                     Exit While
@@ -928,7 +970,7 @@ Public Class CompanyMaster
                 End If
                 ' The handle is disposed only after all tables have been copied, since every
                 ' copy is made before this call.
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -950,6 +992,9 @@ Public Class CompanyMaster
                 ' This form also shows err_GetDataXmlStructure_Form23AC on failure, the same
                 ' text used by the Form 23AC method.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1020,7 +1065,7 @@ Public Class CompanyMaster
                     End If
                 End If
                 ' Disposal happens after all five optional copies are done.
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1040,6 +1085,9 @@ Public Class CompanyMaster
 
                 ' Failures are reported with the shared Form 23AC structure error text.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1101,8 +1149,8 @@ Public Class CompanyMaster
                         ds_GenerateXml.AcceptChanges()
                     End If
                 End If
-                ' The handle is disposed only on the success path, after the last copy.
-                obj_GetRemotClass.Dispose()
+                ' On the success path the handle is disposed here, after the last copy.
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1122,6 +1170,9 @@ Public Class CompanyMaster
 
                 ' The error text is the shared Form 23AC structure message.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1191,9 +1242,9 @@ Public Class CompanyMaster
                         ds_GenerateXml.AcceptChanges()
                     End If
                 End If
-                ' Dispose runs after all copies; a socket failure skips it and goes to the
-                ' prompt.
-                obj_GetRemotClass.Dispose()
+                ' Dispose runs after all copies; after a failure the Finally block disposes
+                ' the handle instead.
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1213,6 +1264,9 @@ Public Class CompanyMaster
 
                 ' Failures show the shared Form 23AC structure message.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1280,7 +1334,7 @@ Public Class CompanyMaster
                         ds_GenerateXml.AcceptChanges()
                     End If
                 End If
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1300,6 +1354,9 @@ Public Class CompanyMaster
 
                 ' Failures show the shared Form 23AC structure message.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1364,7 +1421,7 @@ Public Class CompanyMaster
                     End If
                 End If
                 ' Disposal follows the last copy.
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1384,6 +1441,9 @@ Public Class CompanyMaster
 
                 ' Failures show the shared Form 23AC structure message.
                 ShowMessageError(ex, webConstants.err_GetDataXmlStructure_Form23AC)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1409,7 +1469,7 @@ Public Class CompanyMaster
                 ' CompId is forwarded unchanged, and the data layer's set is returned as it
                 ' comes.
                 ds_GlobalData = obj_GetRemotClass.Companylist_GetDataCompanyGlobalsettings(CompId)
-                obj_GetRemotClass.Dispose()
+                DisposeRemot(obj_GetRemotClass)
                 Exit While
             Catch ex As System.Net.Sockets.SocketException
 
@@ -1429,6 +1489,9 @@ Public Class CompanyMaster
 
                 ' This method shows msgGetdata on failure rather than an err_ constant.
                 ShowMessageError(ex, webConstants.msgGetdata)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(obj_GetRemotClass)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1451,7 +1514,7 @@ Public Class CompanyMaster
                 _remotObject = New W23ACDALC.GetRemotClassObject()
                 ' The string is not inspected or altered in this class.
                 isCompanyCreated = _remotObject.Companylist_InsertRegistrationInfo(InsQry)
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -1468,6 +1531,9 @@ Public Class CompanyMaster
             Catch ex As Exception
                 ' Shows err_InsertRegistrationInfo. isCompanyCreated then stays False.
                 ShowMessageError(ex, webConstants.err_InsertRegistrationInfo)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1489,7 +1555,7 @@ Public Class CompanyMaster
                 ' This is the only assignment to dtRegInfo, so every successful return passes
                 ' this set through as it comes.
                 dtRegInfo = _remotObject.Companylist_GetRegistrationInformation()
-                _remotObject.Dispose()
+                DisposeRemot(_remotObject)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -1507,6 +1573,9 @@ Public Class CompanyMaster
                 ' After this message the method returns Nothing, so callers must check for
                 ' Nothing before reading tables.
                 ShowMessageError(ex, webConstants.err_GetRegistrationInformation)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remotObject)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1521,13 +1590,14 @@ Public Class CompanyMaster
     ''' </summary>
     Public Function GetDataCompanyDetailWordUtil(ByVal CompId As Integer) As DataSet
         Dim dsComp As New DataSet
+        Dim _remot As W23ACDALC.GetRemotClassObject = Nothing
         While True
             Try
-                Dim _remot As New W23ACDALC.GetRemotClassObject()
-                ' The handle is a local declared inside the Try block, so each retry creates a
+                _remot = New W23ACDALC.GetRemotClassObject()
+                ' The handle is a local declared before the loop, and each retry creates a
                 ' new one.
                 dsComp = _remot.Companylist_GetDataCompanyDetailWordUtil(CompId)
-                _remot.Dispose()
+                DisposeRemot(_remot)
                 Exit While
             Catch ex As SocketException
                 _result = ShowMessageSrvConn()
@@ -1543,6 +1613,9 @@ Public Class CompanyMaster
             Catch ex As Exception
                 ' This method shares error_GetData with GetCompanydata.
                 ShowMessageError(ex, webConstants.error_GetData)
+                _result = DialogResult.None
+            Finally
+                DisposeRemot(_remot)
             End Try
             If _result <> DialogResult.Retry Then
                 Exit While
@@ -1550,5 +1623,16 @@ Public Class CompanyMaster
         End While
         Return dsComp
     End Function
+
+    ''' <summary>
+    ''' Disposes the handle when it is set and clears the reference, so a second call does
+    ''' nothing.
+    ''' </summary>
+    Private Sub DisposeRemot(ByRef remot As W23ACDALC.GetRemotClassObject)
+        If Not remot Is Nothing Then
+            remot.Dispose()
+            remot = Nothing
+        End If
+    End Sub
 
 End Class
