@@ -46,9 +46,11 @@ Public Class DesignationMaster
         Dim sqlDs As DataSet
 Again:
         Try
+            Designationlist = Nothing
             Designationlist = New W23ACDALC.GetRemotClassObject
             sqlDs = Designationlist.Designation_CheckDesigExist(Desig)
             Designationlist.Dispose()
+            Designationlist = Nothing
         Catch sockex As Net.Sockets.SocketException
             ' This is the connection-lost handling repeated in every method here. Example: the
             ' server dialog returns Cancel and the exit dialog returns No. That No becomes Retry,
@@ -70,6 +72,8 @@ Again:
             ' and do not raise the reconnection prompt.
             ShowMessageError(ex, "15886861W23020101330BLL1")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Designationlist IsNot Nothing Then Designationlist.Dispose()
         End Try
         Return sqlDs
     End Function
@@ -85,7 +89,6 @@ Again:
             ' webexception is passed ByRef, so the data layer can replace the caller's error
             ' object while the whole queued list is inserted.
             Business_success = Designationlist.Desig_Insert(ArrDesiglist, webexception)
-            Designationlist.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -98,9 +101,13 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ' This handler passes no code string, unlike the load and check methods in this class.
             ShowMessageError(ex)
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Designationlist IsNot Nothing Then Designationlist.Dispose()
+            Designationlist = Nothing
         End Try
         Return Business_success
     End Function
@@ -109,13 +116,13 @@ Again:
         ' This starts as an empty DataSet, so a failed load with no retry yields an empty set
         ' rather than Nothing.
         Dim ds As New DataSet
+        Dim DesignationlistData As W23ACDALC.GetRemotClassObject = Nothing
 DataAgain:
         Try
             ' A local remote object is used here, so the load does not touch the field shared by
             ' the write methods.
-            Dim DesignationlistData As New W23ACDALC.GetRemotClassObject
+            DesignationlistData = New W23ACDALC.GetRemotClassObject
             ds = DesignationlistData.Desig_GetDesigData
-            DesignationlistData.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -128,8 +135,11 @@ DataAgain:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo DataAgain
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W23020101660BLL8")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo DataAgain
+        Finally
+            If DesignationlistData IsNot Nothing Then DesignationlistData.Dispose()
         End Try
         Return ds
     End Function
@@ -144,7 +154,7 @@ Again:
             ' IsDuplicateDesig reads ArrDesiglist.Item(0), so at least one entry must have been
             ' queued. On an empty list ArrayList throws ArgumentOutOfRangeException, which lands
             ' in the general Catch below.
-            If IsDuplicateDesig() = True Then
+            If IsDuplicateDesig() = False Then
 
                 Designationlist = New W23ACDALC.GetRemotClassObject
 
@@ -153,7 +163,6 @@ Again:
                 ' The full queued list is sent, not only the first entry examined by the check
                 ' above.
                 Business_success = Designationlist.Desig_UpdateDesig(ArrDesiglist, webexception)
-                Designationlist.Dispose()
 
             End If
         Catch sockex As Net.Sockets.SocketException
@@ -168,8 +177,12 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W23020101559BLL9")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Designationlist IsNot Nothing Then Designationlist.Dispose()
+            Designationlist = Nothing
         End Try
 
         Return Business_success
@@ -209,7 +222,6 @@ Again:
             CheckDuplctDesig = Designationlist.Designation_CheckDplctDesig(Designation, Id)
 
 
-            Designationlist.Dispose()
 
 
         Catch sockex As Net.Sockets.SocketException
@@ -224,8 +236,12 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W23020101701BLL8")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Designationlist IsNot Nothing Then Designationlist.Dispose()
+            Designationlist = Nothing
         End Try
 
     End Function
@@ -235,12 +251,12 @@ Again:
         ' As in GetDesignationData, a failed load gives an empty DataSet. This one reads through
         ' DirectorList_GetDesig instead of Desig_GetDesigData.
         Dim ds As New DataSet
+        Dim DesignationlistData As W23ACDALC.GetRemotClassObject = Nothing
 DataAgain:
         Try
-            Dim DesignationlistData As New W23ACDALC.GetRemotClassObject
+            DesignationlistData = New W23ACDALC.GetRemotClassObject
             ds = DesignationlistData.DirectorList_GetDesig
 
-            DesignationlistData.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -253,8 +269,11 @@ DataAgain:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo DataAgain
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W23020101331BLL5")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo DataAgain
+        Finally
+            If DesignationlistData IsNot Nothing Then DesignationlistData.Dispose()
         End Try
         Return ds
     End Function
@@ -269,7 +288,6 @@ Again:
         Try
             Designationlist = New W23ACDALC.GetRemotClassObject
             Business_success = Designationlist.Desig_DeleteRec(ID)
-            Designationlist.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -282,8 +300,12 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W23020101770BLL8")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Designationlist IsNot Nothing Then Designationlist.Dispose()
+            Designationlist = Nothing
         End Try
         Return Business_success
     End Function
@@ -324,7 +346,6 @@ Again:
             ' The data layer takes the list, then webexception, then the company id, which is a
             ' different order from Insert's own parameters.
             Business_success = DetailOfMaterial.DetailOfMaterial__Insert(ArrDetailOfMaterial, webexception, Compid)
-            DetailOfMaterial.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -337,8 +358,12 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex)
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If DetailOfMaterial IsNot Nothing Then DetailOfMaterial.Dispose()
+            DetailOfMaterial = Nothing
         End Try
         ' This is False when the call fails and the user does not retry.
         Return Business_success
@@ -346,13 +371,13 @@ Again:
     Public Function GetData(ByVal FYear As Integer, ByVal ProductId As Integer, ByVal Compid As Integer, ByVal detailType As String) As DataSet
         ' Starting from an empty DataSet means callers never get Nothing from this method.
         Dim ds As New DataSet
+        Dim ObjRegister As W23ACDALC.GetRemotClassObject = Nothing
 Again:
         Try
-            Dim ObjRegister As New W23ACDALC.GetRemotClassObject
+            ObjRegister = New W23ACDALC.GetRemotClassObject
             ' The data layer takes Compid before ProductId, the reverse of this method's parameter
             ' order. Keep the two aligned when changing either signature.
             ds = ObjRegister.DetailOfMaterial_GetData(FYear, Compid, ProductId, detailType)
-            ObjRegister.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -365,10 +390,13 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ' Load failures are reported with this call-site code, while Insert failures carry
             ' none.
             ShowMessageError(ex, "15886861W2302010216BLL3")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If ObjRegister IsNot Nothing Then ObjRegister.Dispose()
         End Try
 
         Return ds
@@ -408,7 +436,6 @@ Again:
             ' Here the company id comes before webexception in the data-layer call, matching
             ' Insert's own order only in part.
             Business_success = DetlSpecBnkNotes.DetlSpecBnkNotes_Insert(ArrSpecBankNotes, CompId, webexception)
-            DetlSpecBnkNotes.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -421,8 +448,12 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex)
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If DetlSpecBnkNotes IsNot Nothing Then DetlSpecBnkNotes.Dispose()
+            DetlSpecBnkNotes = Nothing
         End Try
         ' This is False unless DetlSpecBnkNotes_Insert returns.
         Return Business_success
@@ -430,13 +461,13 @@ Again:
     Public Function GetData(ByVal FYear As Integer, ByVal FrmType As String, ByVal Compid As Integer) As DataSet
         ' An empty DataSet is returned when loading fails without a retry.
         Dim ds As New DataSet
+        Dim ShareCapitaldetl As W23ACDALC.GetRemotClassObject = Nothing
 Again:
         Try
-            Dim ShareCapitaldetl As New W23ACDALC.GetRemotClassObject
+            ShareCapitaldetl = New W23ACDALC.GetRemotClassObject
             ' FrmType is passed through unchanged, and the data layer decides what each value
             ' selects.
             ds = ShareCapitaldetl.DetlSpecBnkNotes_DALC_GetData(FYear, FrmType, Compid)
-            ShareCapitaldetl.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -449,8 +480,11 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex, "15886861W2302010365BLL4")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If ShareCapitaldetl IsNot Nothing Then ShareCapitaldetl.Dispose()
         End Try
 
         ' The set returned here is whatever the last successful call produced.
@@ -507,7 +541,6 @@ Again:
             ' Both lists go in one call, so queue general information and director details before
             ' calling Insert. Everything queued since construction is sent each time.
             Business_success = Dir_Detail20Blist.DirDetail20B_Insert(ArrGeneralInfo, ArrDirDetail20B, CompId, webexception)
-            Dir_Detail20Blist.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -520,21 +553,25 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ShowMessageError(ex)
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Dir_Detail20Blist IsNot Nothing Then Dir_Detail20Blist.Dispose()
+            Dir_Detail20Blist = Nothing
         End Try
         ' This is False when the call fails and no retry follows.
         Return Business_success
     End Function
     Public Function GetData(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
+        Dim Dir_Detail20BlistObj As W23ACDALC.GetRemotClassObject = Nothing
 Again:
         Try
-            Dim Dir_Detail20BlistObj As New W23ACDALC.GetRemotClassObject
+            Dir_Detail20BlistObj = New W23ACDALC.GetRemotClassObject
             ' Only year and company select the data, and the result may hold whatever tables the
             ' data layer returns.
             ds = Dir_Detail20BlistObj.DirDetail20B_DALC_GetData(FYear, Compid)
-            Dir_Detail20BlistObj.Dispose()
         Catch sockex As Net.Sockets.SocketException
             dailogResult = ShowMessageSrvConn()
             If dailogResult = Windows.Forms.DialogResult.Cancel Then
@@ -547,10 +584,13 @@ Again:
             End If
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
         Catch ex As Exception
+            dailogResult = Windows.Forms.DialogResult.None
             ' Load failures carry this call-site code, and an empty DataSet is returned if the
             ' user does not retry.
             ShowMessageError(ex, "15886861W2302010370BLL4")
             If dailogResult = Windows.Forms.DialogResult.Retry Then GoTo Again
+        Finally
+            If Dir_Detail20BlistObj IsNot Nothing Then Dir_Detail20BlistObj.Dispose()
         End Try
         Return ds
     End Function
