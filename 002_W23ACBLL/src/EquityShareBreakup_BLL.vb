@@ -44,6 +44,7 @@ Public Class EquityShareBreakup_BLL
                 objEquityBLL = New GetRemotClassObject()
                 Insert = objEquityBLL.EquityShareBreakup_Insert(EquityList, CompId, webexception)
                 objEquityBLL.Dispose()
+                objEquityBLL = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -58,6 +59,12 @@ Public Class EquityShareBreakup_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, ConstTitleAddMsg)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objEquityBLL IsNot Nothing Then
+                    objEquityBLL.Dispose()
+                    objEquityBLL = Nothing
+                End If
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -67,10 +74,10 @@ Public Class EquityShareBreakup_BLL
         ' layer unchanged.
         GetData = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 GetData = Datalayerobj.EquityShareBreakup_DALC_GetData(FYear, Compid, _frmtype)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -84,6 +91,9 @@ Public Class EquityShareBreakup_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, CONST_DATAGET)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
