@@ -38,13 +38,12 @@ Public Class FinacialPosition_BLL
         ' Only a socket failure can repeat this loop. OK on the server dialog followed by No on
         ' the exit dialog sets msgResult to Retry, and a new remote object is built. Yes exits the
         ' application. Any other exception only shows an error, and Insert keeps its default
-        ' False. Because msgResult is a field, the loop condition still sees a Retry left by an
-        ' earlier failure.
+        ' False. Because msgResult is a field, any other exception clears it, so a Retry left by
+        ' an earlier failure does not repeat the loop.
         Do
             Try
                 objFinacialPosition_DALC = New GetRemotClassObject()
                 Insert = objFinacialPosition_DALC.FinacialPosition_Insert(FinacialPostionList, CompId, webexception)
-                objFinacialPosition_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
@@ -58,6 +57,10 @@ Public Class FinacialPosition_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, ConstTitleAddMsg)
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objFinacialPosition_DALC IsNot Nothing Then objFinacialPosition_DALC.Dispose()
+                objFinacialPosition_DALC = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
 
@@ -68,10 +71,10 @@ Public Class FinacialPosition_BLL
         ' Nothing.
         GetData = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 GetData = Datalayerobj.FinacialPosition_GetData(FYear, Compid)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
@@ -85,6 +88,9 @@ Public Class FinacialPosition_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, CONST_DATAGET)
+                msgResult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
