@@ -6,9 +6,8 @@ Public Class FinancialParameter_BLL
     Inherits bll_UtilFunction
     ''' <summary>
     ''' Shared by every call in this class, this field decides when the loop stops: any value other
-    ''' than Retry ends it. The generic Exception handler leaves it unchanged, so on that path the
-    ''' loop's exit depends on whatever an earlier call left here, which starts as
-    ''' DialogResult.None.
+    ''' than Retry ends it. Each attempt clears it first, so only a Retry answer to this attempt's
+    ''' connection prompt runs the loop again.
     ''' </summary>
     Dim ReturnValue As DialogResult
     Public Data_FinancialParameters As New FinancialParameters
@@ -36,16 +35,16 @@ Public Class FinancialParameter_BLL
     Public Function Insert(ByRef webexception As BrasatiaException.BrasatiaException, ByVal CompId As Integer) As Boolean
         Do
             Try
+                ReturnValue = Windows.Forms.DialogResult.None
                 obj = New GetRemotClassObject
                 Dim result As Boolean = obj.FinancialParameters_Insert(lst, CompId, webexception)
-                obj.Dispose()
                 Return result
             Catch ex As SocketException
-                ' Choosing Retry here leads on to the exit prompt. Answering Yes there sets
-                ' ReturnValue to OK, which ends the loop so Insert falls through to False; any
-                ' other answer calls ExitApplication.
+                ' Choosing Retry here runs the loop again; any other choice leads on to the exit
+                ' prompt. Answering Yes there sets ReturnValue to OK, which ends the loop so Insert
+                ' falls through to False; any other answer calls ExitApplication.
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -55,6 +54,9 @@ Public Class FinancialParameter_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Insert,BLL")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         ' Reached only when the loop ends without a successful remote call.
@@ -68,14 +70,15 @@ Public Class FinancialParameter_BLL
     Public Function GetData(ByVal FrmType As String, ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim obj As GetRemotClassObject = Nothing
             Try
-                Dim obj As New GetRemotClassObject
+                ReturnValue = Windows.Forms.DialogResult.None
+                obj = New GetRemotClassObject
                 ds = obj.FinParameter_DALC_GetData(FrmType, FYear, Compid)
-                obj.Dispose()
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -85,6 +88,8 @@ Public Class FinancialParameter_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "GetData,BLL")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return ds
@@ -95,13 +100,13 @@ Public Class FinancialParameter_BLL
     Public Function deleteGetData(ByVal FrmType As String, ByVal FYear As Integer, ByVal Compid As Integer) As Boolean
         Do
             Try
+                ReturnValue = Windows.Forms.DialogResult.None
                 obj = New GetRemotClassObject
                 Dim result As Boolean = obj.FinParameter_DALC_deleteGetData(FrmType, FYear, Compid)
-                obj.Dispose()
                 Return result
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -111,6 +116,9 @@ Public Class FinancialParameter_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "deleteGetdata Bll")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return False
