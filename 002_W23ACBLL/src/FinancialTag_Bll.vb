@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Partial Public Class FinancialTag_BLL
     Inherits bll_UtilFunction
     ''' <summary>
-    ''' This field is read by each method's Loop Until test. Only the SocketException branch sets
-    ''' it, so a generic exception repeats the call only if an earlier failure left Retry here.
+    ''' This field is read by each method's Loop Until test. The SocketException branch sets it and
+    ''' a generic exception clears it, so only Retry on the connection message repeats the call.
     ''' </summary>
     Private ReturnValue As DialogResult
     Dim obj As GetRemotClassObject
@@ -31,19 +31,23 @@ Partial Public Class FinancialTag_BLL
                 ' connection.
                 If lst.Count > 0 Then
                     obj = New GetRemotClassObject()
-                    Dim result As Boolean = obj.FinTag_Insert(lst, CompId, webexception)
-                    obj.Dispose()
+                    Dim result As Boolean
+                    Try
+                        result = obj.FinTag_Insert(lst, CompId, webexception)
+                    Finally
+                        obj.Dispose()
+                    End Try
                     Return result
                 Else
                     Return True
                 End If
 
             Catch ex As SocketException
-                ' Choosing Retry on the connection message moves to the exit prompt. Answering Yes
-                ' sets OK, which stops the loop so Insert returns False; any other answer calls
-                ' ExitApplication.
+                ' Choosing Retry on the connection message runs the loop again. Any other answer
+                ' moves to the exit prompt. Answering Yes sets OK, which stops the loop so Insert
+                ' returns False; any other answer calls ExitApplication.
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -52,9 +56,10 @@ Partial Public Class FinancialTag_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' ShowMessageError does not change ReturnValue, so the loop runs Insert again only
-                ' if ReturnValue already held Retry.
+                ' ReturnValue is cleared after ShowMessageError, so the loop does not run Insert
+                ' again.
                 ShowMessageError(ex, "Insert,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return False
@@ -69,12 +74,15 @@ Partial Public Class FinancialTag_BLL
         Do
             Try
                 Dim obj As New GetRemotClassObject()
-                ds = obj.FinTag_DALC_GetData(FYear, Compid)
-                obj.Dispose()
+                Try
+                    ds = obj.FinTag_DALC_GetData(FYear, Compid)
+                Finally
+                    obj.Dispose()
+                End Try
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -84,6 +92,7 @@ Partial Public Class FinancialTag_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "GetData,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return ds
@@ -99,12 +108,15 @@ Partial Public Class FinancialTag_BLL
         Do
             Try
                 Dim obj As New GetRemotClassObject()
-                ds = obj.FinTag_DALC_GetData_Compare(FYear, Compid)
-                obj.Dispose()
+                Try
+                    ds = obj.FinTag_DALC_GetData_Compare(FYear, Compid)
+                Finally
+                    obj.Dispose()
+                End Try
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -114,6 +126,7 @@ Partial Public Class FinancialTag_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "GetData,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return ds
@@ -128,15 +141,18 @@ Partial Public Class FinancialTag_BLL
         Do
             Try
                 Dim obj As New GetRemotClassObject()
-                obj.FinTag_DALC_DeleteFinanceTagdata(FYear, CompId, FinTagType)
-                obj.Dispose()
+                Try
+                    obj.FinTag_DALC_DeleteFinanceTagdata(FYear, CompId, FinTagType)
+                Finally
+                    obj.Dispose()
+                End Try
                 ' A Sub cannot leave the loop by returning a value, so it needs Exit Do. Without
                 ' it, a Retry left in ReturnValue by an earlier failure would make the delete run
                 ' again.
                 Exit Do
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -146,6 +162,7 @@ Partial Public Class FinancialTag_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "FinTag_DALC_DeleteFinanceTagdata,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
     End Sub
