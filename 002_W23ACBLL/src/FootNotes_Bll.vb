@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Public Class FootNotes_BLL
     Inherits bll_UtilFunction
     ''' <summary>
-    ''' This field is read by each loop's Until test and keeps its value between calls; only the
-    ''' SocketException branch assigns it.
+    ''' This field is read by each loop's Until test and keeps its value between calls; the
+    ''' SocketException branches assign it, and each method clears it at the start of each attempt.
     ''' </summary>
     Private ReturnValue As DialogResult
     Dim obj As GetRemotClassObject
@@ -27,21 +27,26 @@ Public Class FootNotes_BLL
     Public Function Insert(ByRef webexception As BrasatiaException.BrasatiaException, ByVal CompId As Integer) As Boolean
         Do
             Try
+                ReturnValue = Windows.Forms.DialogResult.None
                 ' With nothing queued, Insert returns True at once and makes no remote connection.
                 If lst.Count > 0 Then
 
                     obj = New GetRemotClassObject()
-                    Dim result As Boolean = obj.FootNote_Insert(lst, CompId, webexception)
-                    obj.Dispose()
+                    Dim result As Boolean
+                    Try
+                        result = obj.FootNote_Insert(lst, CompId, webexception)
+                    Finally
+                        obj.Dispose()
+                    End Try
                     Return result
                 Else
                     Return True
                 End If
             Catch ex As SocketException
-                ' Choosing Retry leads to the exit prompt. Yes there sets OK, which ends the loop
-                ' and makes Insert return False; any other answer calls ExitApplication.
+                ' Choosing Retry tries again; any other choice leads to the exit prompt. Yes there sets OK,
+                ' which ends the loop and makes Insert return False; any other answer calls ExitApplication.
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -50,8 +55,8 @@ Public Class FootNotes_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Shows the error and leaves ReturnValue as it was, so the loop usually stops here
-                ' and Insert returns False.
+                ' Shows the error; ReturnValue was cleared at the start of the attempt, so the loop
+                ' stops here and Insert returns False.
                 ShowMessageError(ex, "Insert,BLL")
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
@@ -67,13 +72,17 @@ Public Class FootNotes_BLL
         Dim ds As New DataSet()
         Do
             Try
+                ReturnValue = Windows.Forms.DialogResult.None
                 Dim obj As New GetRemotClassObject()
-                ds = obj.FootNote_DALC_GetData(FYear, Compid)
-                obj.Dispose()
+                Try
+                    ds = obj.FootNote_DALC_GetData(FYear, Compid)
+                Finally
+                    obj.Dispose()
+                End Try
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -96,13 +105,17 @@ Public Class FootNotes_BLL
         Dim ds As New DataSet()
         Do
             Try
+                ReturnValue = Windows.Forms.DialogResult.None
                 Dim obj As New GetRemotClassObject()
-                ds = obj.FootNote_DALC_GetData_comparion(FYear, Compid)
-                obj.Dispose()
+                Try
+                    ds = obj.FootNote_DALC_GetData_comparion(FYear, Compid)
+                Finally
+                    obj.Dispose()
+                End Try
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
