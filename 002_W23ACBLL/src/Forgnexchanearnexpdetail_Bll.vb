@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Public Class Forgnexchanearnexpdetail_BLL
     Inherits bll_UtilFunction
     ''' <summary>
-    ''' This field drives the loop exit in all three calls; a generic exception leaves it unchanged
-    ''' from the last connection failure.
+    ''' This field drives the loop exit in all three calls; a generic exception clears it, so only
+    ''' Retry on the connection message repeats a call.
     ''' </summary>
     Private ReturnValue As DialogResult
     Public Data_forgnXchnge As New Forgnexchanearnexpdetail
@@ -34,13 +34,13 @@ Public Class Forgnexchanearnexpdetail_BLL
             Try
                 obj = New GetRemotClassObject
                 Dim result As Boolean = obj.FornXchange_Insert(lst, Compid, webexception)
-                obj.Dispose()
                 Return result
             Catch ex As SocketException
-                ' Retry leads on to the exit prompt. Yes sets OK, which ends the loop so Insert
-                ' returns False; any other answer calls ExitApplication.
+                ' Retry runs the loop again; any other answer leads on to the exit prompt. Yes sets
+                ' OK, which ends the loop so Insert returns False; any other answer calls
+                ' ExitApplication.
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -50,6 +50,12 @@ Public Class Forgnexchanearnexpdetail_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Insert,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then
+                    obj.Dispose()
+                    obj = Nothing
+                End If
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return False
@@ -62,14 +68,14 @@ Public Class Forgnexchanearnexpdetail_BLL
     Public Function GetData(ByVal FYear As Integer, ByVal Frmtype As String, ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim obj As GetRemotClassObject = Nothing
             Try
-                Dim obj As New GetRemotClassObject
+                obj = New GetRemotClassObject
                 ds = obj.FornXchange_DALC_Getdata(FYear, Frmtype, Compid)
-                obj.Dispose()
                 Return ds
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -79,6 +85,9 @@ Public Class Forgnexchanearnexpdetail_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "GetData,BLL")
+                ReturnValue = Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         Return ds
@@ -92,11 +101,10 @@ Public Class Forgnexchanearnexpdetail_BLL
             Try
                 obj = New GetRemotClassObject
                 Dim result As Object = obj.FornXchange_DALC_deleteGetdata(FYear, Frmtype, Compid)
-                obj.Dispose()
                 Return result
             Catch ex As SocketException
                 ReturnValue = ShowMessageSrvConn()
-                If ReturnValue = Windows.Forms.DialogResult.Retry Then
+                If ReturnValue <> Windows.Forms.DialogResult.Retry Then
                     ReturnValue = ShowMessageExit()
                     If ReturnValue = Windows.Forms.DialogResult.Yes Then
                         ReturnValue = Windows.Forms.DialogResult.OK
@@ -106,6 +114,12 @@ Public Class Forgnexchanearnexpdetail_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "deleteGetdata Bll")
+                ReturnValue = Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then
+                    obj.Dispose()
+                    obj = Nothing
+                End If
             End Try
         Loop Until ReturnValue <> Windows.Forms.DialogResult.Retry
         ' Reached only when the loop ends without a successful call, so callers see Nothing
