@@ -61,19 +61,20 @@ Public Class Form17_BLL
                 objDALC = New W23ACDALC.GetRemotClassObject
                 Insert = objDALC.Form17_Insert(ObjArrForm17, ObjArrForm17_2, CompId, webexception)
                 objDALC.Dispose()
+                objDALC = Nothing
                 ' Leaves the loop directly, so the loop test is never evaluated after a successful
                 ' call.
                 Exit Do
             Catch ex As SocketException
-                ' Connection failure, first dialog. Any answer other than Retry stays in
-                ' DialogResult_, ends the loop and leaves the default result.
+                ' Connection failure, first dialog. Retry stays in DialogResult_ and the loop
+                ' makes a fresh attempt; any other answer goes on to the exit prompt.
                 DialogResult_ = ShowMessageSrvConn()
                 ' The condition is a nonzero constant, which converts to True, so this block
                 ' always runs.
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
-                        ' Example: Retry on the first dialog and then Cancel here sets
-                        ' DialogResult_ back to Retry, and the loop makes a fresh attempt. Any
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
+                        ' Example: Abort on the first dialog and then Cancel here sets
+                        ' DialogResult_ to Retry, and the loop makes a fresh attempt. Any
                         ' other answer here closes the application.
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
@@ -84,9 +85,11 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The dialog's answer is not kept; the loop test reads DialogResult_ as it already
-                ' stands.
-                ShowMessageError(ex, "1")
+                ' The dialog's answer is kept, so the loop test reads the answer given here.
+                DialogResult_ = ShowMessageError(ex, "1")
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
+                objDALC = Nothing
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -97,17 +100,19 @@ Public Class Form17_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         GetData = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 ' Replaces the empty set only when the call returns; on an exception the empty set
                 ' stays.
                 GetData = objDalc.Form17_DALC_GetData(Compid, FYear)
                 objDalc.Dispose()
+                objDalc = Nothing
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -117,7 +122,9 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "37")
+                DialogResult_ = ShowMessageError(ex, "37")
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -128,15 +135,17 @@ Public Class Form17_BLL
     Public Function GetData_Form17(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         GetData_Form17 = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetData_Form17 = objDalc.Form17_DALC_GetDataForForm17(Compid, _frmtype, ValueOfID)
                 objDalc.Dispose()
+                objDalc = Nothing
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -146,7 +155,9 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "3877")
+                DialogResult_ = ShowMessageError(ex, "3877")
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -156,15 +167,17 @@ Public Class Form17_BLL
     Public Function GetData_FormCHG4_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormCHG4_Gen = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetData_FormCHG4_Gen = objDalc.Form17_GetData_FormCHG4_Gen(FYear, ID_tbl2, CompId)
                 objDalc.Dispose()
+                objDalc = Nothing
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -174,7 +187,9 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "3838")
+                DialogResult_ = ShowMessageError(ex, "3838")
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -185,15 +200,17 @@ Public Class Form17_BLL
     ''' </summary>
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer) As Boolean
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 CheckRecordExist = objDalc.Form17_CheckRecordExist(FYear, CompId)
                 objDalc.Dispose()
+                objDalc = Nothing
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -203,7 +220,9 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "3879")
+                DialogResult_ = ShowMessageError(ex, "3879")
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -213,15 +232,17 @@ Public Class Form17_BLL
     Public Function GetMasterdata(ByVal CompId As Integer, ByVal FYear As Integer) As DataSet
         GetMasterdata = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetMasterdata = objDalc.Form17_DALC_GetMasterdata(CompId, FYear)
                 objDalc.Dispose()
+                objDalc = Nothing
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -231,7 +252,9 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "3912")
+                DialogResult_ = ShowMessageError(ex, "3912")
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -245,11 +268,12 @@ Public Class Form17_BLL
                 objDALC = New W23ACDALC.GetRemotClassObject
                 DeleteRec = objDALC.Form17_DeleteRec(id, CompId, webexception)
                 objDALC.Dispose()
+                objDALC = Nothing
                 Exit Do
             Catch ex As SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -259,9 +283,12 @@ Public Class Form17_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Unlike the other methods, the error dialog's answer is stored. If it is Retry,
+                ' As in the other methods, the error dialog's answer is stored. If it is Retry,
                 ' the delete is attempted again; any other answer ends the loop.
                 DialogResult_ = ShowMessageError(ex, "52")
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
+                objDALC = Nothing
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
