@@ -52,16 +52,15 @@ Public Class Form18_BLL
             Try
                 objDALC = New W23ACDALC.GetRemotClassObject
                 Insert = objDALC.Form18_Insert(ObjArrForm18, ObjArrForm18_2, CompId, webexception)
-                objDALC.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
-                ' First dialog; any answer but Retry ends the loop with the default result. Retry
-                ' leads to the exit prompt, where Cancel means keep trying and any other answer
-                ' closes the application.
+                ' First dialog; Retry makes the loop try again. Any other answer leads to the
+                ' exit prompt, where Cancel means keep trying and any other answer closes the
+                ' application.
                 DialogResult_ = ShowMessageSrvConn()
                 ' A nonzero constant converts to True, so this block always runs.
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -72,6 +71,12 @@ Public Class Form18_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "1")
+                DialogResult_ = Windows.Forms.DialogResult.None
+            Finally
+                If objDALC IsNot Nothing Then
+                    objDALC.Dispose()
+                    objDALC = Nothing
+                End If
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -81,15 +86,15 @@ Public Class Form18_BLL
         ' not complete.
         GetData = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetData = objDalc.Form18_DALC_GetData(Compid, FYear)
-                objDalc.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -100,6 +105,9 @@ Public Class Form18_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "3939")
+                DialogResult_ = Windows.Forms.DialogResult.None
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -113,12 +121,11 @@ Public Class Form18_BLL
             Try
                 objDALC = New W23ACDALC.GetRemotClassObject
                 DeleteRec = objDALC.Form18_DeleteRec(id, CompId, webexception)
-                objDALC.Dispose()
                 Exit Do
             Catch ex As SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -129,6 +136,12 @@ Public Class Form18_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "52")
+                DialogResult_ = Windows.Forms.DialogResult.None
+            Finally
+                If objDALC IsNot Nothing Then
+                    objDALC.Dispose()
+                    objDALC = Nothing
+                End If
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -138,15 +151,15 @@ Public Class Form18_BLL
     Public Function GetData_Form18(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         GetData_Form18 = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetData_Form18 = objDalc.Form18_DALC_GetDataForForm18(Compid, _frmtype, ValueOfID)
-                objDalc.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -159,6 +172,9 @@ Public Class Form18_BLL
                 ' The answer is kept in a local that is never read, so it does not affect whether
                 ' the loop repeats.
                 Dim temp As DialogResult = ShowMessageError(ex, "3939")
+                DialogResult_ = Windows.Forms.DialogResult.None
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
@@ -169,17 +185,17 @@ Public Class Form18_BLL
     Public Function GetData_FormINC22_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormINC22_Gen = New DataSet
         Do
+            Dim objDalc As W23ACDALC.GetRemotClassObject = Nothing
             Try
                 ' A new proxy is made on each pass, so a retry after a dropped connection starts
                 ' with a fresh object.
-                Dim objDalc As New W23ACDALC.GetRemotClassObject
+                objDalc = New W23ACDALC.GetRemotClassObject
                 GetData_FormINC22_Gen = objDalc.Form18_GetData_FormINC22_Gen(FYear, ID_tbl2, CompId)
-                objDalc.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DialogResult_ = ShowMessageSrvConn()
                 If 1 Then
-                    If DialogResult_ = Windows.Forms.DialogResult.Retry Then
+                    If DialogResult_ <> Windows.Forms.DialogResult.Retry Then
                         DialogResult_ = ShowMessageExit()
                         If DialogResult_ = Windows.Forms.DialogResult.Cancel Then
                             DialogResult_ = Windows.Forms.DialogResult.Retry
@@ -190,6 +206,9 @@ Public Class Form18_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "3966")
+                DialogResult_ = Windows.Forms.DialogResult.None
+            Finally
+                If objDalc IsNot Nothing Then objDalc.Dispose()
             End Try
         Loop While DialogResult_ = Windows.Forms.DialogResult.Retry
     End Function
