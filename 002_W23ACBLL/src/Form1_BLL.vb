@@ -131,14 +131,13 @@ Public Class Form1_BLL
                 ' The lists are passed as they stand, so anything queued through the Add
                 ' methods before this point is included in the save.
                 Insert = CInt(oDALC.Form1_Insert(Me.aList_Form1_2, Me.aList_Form1_Articles, Me.aList_Form1, Me.aList_Form1_Promoters, aList_Promoter_DeletedID, CompId, webexception))
-                oDALC.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                ' Trace: the user answers Retry, then the exit prompt appears. Answering No
-                ' sets msgResult to None, so the loop condition is false and Insert returns 0.
-                ' Any other answer calls ExitApplication.
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                ' Trace: answering Retry runs the loop again. Any other answer shows the exit
+                ' prompt. Answering No sets msgResult to None, so the loop condition is false
+                ' and Insert returns 0. Any other answer calls ExitApplication.
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -147,7 +146,11 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_Save)
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
 
@@ -161,17 +164,16 @@ Public Class Form1_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal _frmtype As String) As DataSet
         GetData = New DataSet
         Do
+            ' Each attempt gets a local remote object, which is disposed when the attempt
+            ' ends.
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                ' Each attempt gets a local remote object, which is disposed once the data set
-                ' has come back.
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 GetData = oDALC_NatOfBus.Form1_DALC_GetData(Compid, _frmtype)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -180,7 +182,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -192,17 +197,16 @@ Public Class Form1_BLL
     Public Function GetData_Form1(ByVal Compid As Integer, ByVal masterId As Integer) As DataSet
         GetData_Form1 = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 ' masterId goes to the service unchanged; this class does no check on it, for
                 ' example for zero.
                 GetData_Form1 = oDALC_NatOfBus.Form1_DALC_GetDataForForm1(Compid, masterId)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -211,7 +215,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -222,17 +229,16 @@ Public Class Form1_BLL
     Public Function GetDataRecordMaster(ByVal Compid As Integer) As DataSet
         GetDataRecordMaster = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 ' The result replaces the empty default only after the remote call returns, so
                 ' a socket error mid-call leaves the empty set in place.
                 GetDataRecordMaster = oDALC_NatOfBus.Form1_DALC_GetDataRecordMaster(Compid)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -241,7 +247,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -252,17 +261,16 @@ Public Class Form1_BLL
     Public Function GetDataRecordArtical(ByVal Compid As Integer) As DataSet
         GetDataRecordArtical = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 ' A failure before this assignment completes leaves the empty DataSet as the
                 ' function result.
                 GetDataRecordArtical = oDALC_NatOfBus.Form1_DALC_GetDataRecordArtical(Compid)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -271,7 +279,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -283,17 +294,16 @@ Public Class Form1_BLL
 
         GetData_Form1_Promoters = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 ' A retry creates a new local object here, because the one from the failed
                 ' attempt is never reused.
                 GetData_Form1_Promoters = oDALC_NatOfBus.Form1_DALC_GetDataForForm1_Promoters(Compid)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -302,7 +312,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -314,17 +327,16 @@ Public Class Form1_BLL
 
         GetData_Form1_Articles = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 ' Unlike AddForm1_Articles_List, this only reads from the service and does not
                 ' touch the queued articles list.
                 GetData_Form1_Articles = oDALC_NatOfBus.Form1_DALC_GetDataForForm1_Articles(Compid)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -333,7 +345,10 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetDataResult)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -343,15 +358,14 @@ Public Class Form1_BLL
     Public Function GetMasterdata(ByVal Compid As Integer) As DataSet
         GetMasterdata = New DataSet
         Do
+            Dim oDALC_NatOfBus As GetRemotClassObject = Nothing
             Try
-                Dim oDALC_NatOfBus As GetRemotClassObject
                 oDALC_NatOfBus = New GetRemotClassObject
                 GetMasterdata = oDALC_NatOfBus.Form1_DALC_GetMasterdata(Compid)
-                oDALC_NatOfBus.Dispose()
                 Exit Do
             Catch sockEx As System.Net.Sockets.SocketException
                 msgResult = Me.ShowMessageSrvConn()
-                If msgResult = Windows.Forms.DialogResult.Retry Then
+                If msgResult <> Windows.Forms.DialogResult.Retry Then
                     msgResult = Me.ShowMessageExit()
                     If msgResult = Windows.Forms.DialogResult.No Then
                         msgResult = Windows.Forms.DialogResult.None
@@ -360,9 +374,12 @@ Public Class Form1_BLL
                     End If
                 End If
             Catch ex As Exception
+                msgResult = Windows.Forms.DialogResult.None
                 ' This is the only read function that reports ErrorBll_GetData instead of
                 ' ErrorBll_GetDataResult.
                 Me.ShowMessageError(ex, Messages.ErrorBll_GetData)
+            Finally
+                If oDALC_NatOfBus IsNot Nothing Then oDALC_NatOfBus.Dispose()
             End Try
         Loop While msgResult = Windows.Forms.DialogResult.Retry
     End Function
