@@ -45,7 +45,6 @@ Public Class Form23B_BLL
             Try
                 ObjGetRemotClassObject = New GetRemotClassObject
                 Insert = ObjGetRemotClassObject.GeneralInfo_Insert(Me.arrListGeneralInfo, CompId, webexception)
-                ObjGetRemotClassObject.Dispose()
                 Exit Do
             Catch sckerr As System.Net.Sockets.SocketException
                 ' Yes then Yes ends the loop with Cancel. Yes then No exits the application. Retry
@@ -61,6 +60,9 @@ Public Class Form23B_BLL
                 End If
             Catch ex As Exception
                 UserSelection = Me.ShowMessageError(ex, CapitalDir.ConstErrLogAddress)
+            Finally
+                If ObjGetRemotClassObject IsNot Nothing Then ObjGetRemotClassObject.Dispose()
+                ObjGetRemotClassObject = Nothing
             End Try
         Loop Until UserSelection <> vbRetry
     End Function
@@ -70,10 +72,10 @@ Public Class Form23B_BLL
     Function GetData(ByVal FYear As Integer, ByVal Compid As Integer, ByVal _frmtype As String) As DataSet
         GetData = New DataSet
         Do
+            Dim objFormState6DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormState6DALC As New GetRemotClassObject
+                objFormState6DALC = New GetRemotClassObject
                 GetData = objFormState6DALC.Form23B_DALC_GetData(FYear, Compid, _frmtype)
-                objFormState6DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 UserSelection = ShowMessageSrvConn()
@@ -86,9 +88,10 @@ Public Class Form23B_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The dialog's answer is not stored, so the loop condition reads whatever
-                ' UserSelection held before.
-                Me.ShowMessageError(ex, "GetData Form23B")
+                ' The dialog's answer is stored, so the loop condition reads the user's choice.
+                UserSelection = Me.ShowMessageError(ex, "GetData Form23B")
+            Finally
+                If objFormState6DALC IsNot Nothing Then objFormState6DALC.Dispose()
             End Try
         Loop Until UserSelection <> vbRetry
     End Function
@@ -99,10 +102,10 @@ Public Class Form23B_BLL
     Function GetData_Form23B_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form23B_Gen = New DataSet
         Do
+            Dim objFormState6DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormState6DALC As New GetRemotClassObject
+                objFormState6DALC = New GetRemotClassObject
                 GetData_Form23B_Gen = objFormState6DALC.XML_DALC_GetData_Form23B_Gen(FYear, Compid)
-                objFormState6DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 UserSelection = ShowMessageSrvConn()
@@ -115,7 +118,9 @@ Public Class Form23B_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "GetData Form23B")
+                UserSelection = Me.ShowMessageError(ex, "GetData Form23B")
+            Finally
+                If objFormState6DALC IsNot Nothing Then objFormState6DALC.Dispose()
             End Try
         Loop Until UserSelection <> vbRetry
     End Function
