@@ -77,7 +77,6 @@ Public Class Form23_BLL
                 ' connection starts fresh.
                 _GetRemotObj = New GetRemotClassObject
                 Insert = _GetRemotObj.Form23_Insert(Me.arrListForm23, Me.arrListForm23_ResoAgreement, Me.arrListForm23_Liquidator, CompId, webexception, Data_Form23_ID, aList_Reso_DeletedID, aList_Agreement_DeletedID, arrList_Liqui_DeletedID)
-                _GetRemotObj.Dispose()
                 Exit Do
             Catch sckerr As System.Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -94,6 +93,11 @@ Public Class Form23_BLL
             Catch ex As Exception
                 ' The error dialog's answer decides the loop. Retry sends the same lists again.
                 _UserSelection = ShowMessageError(ex, CapitalDir.ConstErrLogAddress)
+            Finally
+                If _GetRemotObj IsNot Nothing Then
+                    _GetRemotObj.Dispose()
+                    _GetRemotObj = Nothing
+                End If
             End Try
         Loop Until _UserSelection <> vbRetry
     End Function
@@ -107,7 +111,6 @@ Public Class Form23_BLL
             Try
                 _GetRemotObj = New GetRemotClassObject
                 InsertDetails = _GetRemotObj.Form23_ResoAgreement_Insert(Me.arrListForm23_ResoAgreement, CompId, webexception)
-                _GetRemotObj.Dispose()
                 Exit Do
             Catch sckerr As System.Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -124,6 +127,11 @@ Public Class Form23_BLL
             Catch ex As Exception
                 ' Same handling as Insert: a Retry answer sends the list again.
                 _UserSelection = ShowMessageError(ex, "Insert Mgt14 details")
+            Finally
+                If _GetRemotObj IsNot Nothing Then
+                    _GetRemotObj.Dispose()
+                    _GetRemotObj = Nothing
+                End If
             End Try
         Loop Until _UserSelection <> vbRetry
     End Function
@@ -135,7 +143,6 @@ Public Class Form23_BLL
             Try
                 _GetRemotObj = New GetRemotClassObject
                 InsertDetailsOfLiquidator = _GetRemotObj.Form23_Liquidator_Insert(Me.arrListForm23_Liquidator, CompId, webexception)
-                _GetRemotObj.Dispose()
                 Exit Do
             Catch sckerr As System.Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -150,9 +157,13 @@ Public Class Form23_BLL
                 End If
 
             Catch ex As Exception
-                ' The dialog's answer is not stored here. Whether the loop repeats depends on the
-                ' value _UserSelection already holds from an earlier prompt.
-                Me.ShowMessageError(ex, "Insert Form23 Liquidator details")
+                ' The dialog's answer decides whether the loop repeats.
+                _UserSelection = Me.ShowMessageError(ex, "Insert Form23 Liquidator details")
+            Finally
+                If _GetRemotObj IsNot Nothing Then
+                    _GetRemotObj.Dispose()
+                    _GetRemotObj = Nothing
+                End If
             End Try
         Loop Until _UserSelection <> vbRetry
     End Function
@@ -164,11 +175,11 @@ Public Class Form23_BLL
         ' rather than Nothing, so callers can read Tables without a null check.
         GetData = New DataSet
         Do
+            Dim objForm23DALC As GetRemotClassObject = Nothing
             Try
                 ' Local remote object, created and disposed within one attempt.
-                Dim objForm23DALC As New GetRemotClassObject
+                objForm23DALC = New GetRemotClassObject
                 GetData = objForm23DALC.Form23_DALC_GetData(Compid, FYear)
-                objForm23DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -182,9 +193,11 @@ Public Class Form23_BLL
 
                 End If
             Catch ex As Exception
-                ' As in InsertDetailsOfLiquidator, the dialog's answer is discarded. The loop then
-                ' reads the earlier value of _UserSelection.
-                Me.ShowMessageError(ex, "Get Form23")
+                ' As in InsertDetailsOfLiquidator, the dialog's answer decides whether the loop
+                ' repeats.
+                _UserSelection = Me.ShowMessageError(ex, "Get Form23")
+            Finally
+                If objForm23DALC IsNot Nothing Then objForm23DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -195,10 +208,10 @@ Public Class Form23_BLL
     Function GetData_Form23(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = 0) As DataSet
         GetData_Form23 = New DataSet
         Do
+            Dim objForm23DALC As GetRemotClassObject = Nothing
             Try
-                Dim objForm23DALC As New GetRemotClassObject
+                objForm23DALC = New GetRemotClassObject
                 GetData_Form23 = objForm23DALC.Form23_DALC_GetDataForForm23(Compid, _frmtype, ValueOfID)
-                objForm23DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -212,7 +225,9 @@ Public Class Form23_BLL
 
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "Get Form23")
+                _UserSelection = Me.ShowMessageError(ex, "Get Form23")
+            Finally
+                If objForm23DALC IsNot Nothing Then objForm23DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -223,10 +238,10 @@ Public Class Form23_BLL
     Function GetData_Form23_ResoAgreement(ByVal Compid As Integer, ByVal _Type As String) As DataSet
         GetData_Form23_ResoAgreement = New DataSet
         Do
+            Dim objFormState7DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormState7DALC As New GetRemotClassObject
+                objFormState7DALC = New GetRemotClassObject
                 GetData_Form23_ResoAgreement = objFormState7DALC.Form23_DALC_GetDataForForm23_ResoAgreement(Compid, _Type)
-                objFormState7DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -240,7 +255,9 @@ Public Class Form23_BLL
 
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "Get Details of Form23")
+                _UserSelection = Me.ShowMessageError(ex, "Get Details of Form23")
+            Finally
+                If objFormState7DALC IsNot Nothing Then objFormState7DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -250,10 +267,10 @@ Public Class Form23_BLL
     Function GetData_Form23_Liquidator(ByVal Compid As Integer, ByVal Data_Form23_ID As Integer) As DataSet
         GetData_Form23_Liquidator = New DataSet
         Do
+            Dim objFormState17DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormState17DALC As New GetRemotClassObject
+                objFormState17DALC = New GetRemotClassObject
                 GetData_Form23_Liquidator = objFormState17DALC.Form23_DALC_GetDataForForm23_Liquidator(Compid, Data_Form23_ID)
-                objFormState17DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -267,7 +284,9 @@ Public Class Form23_BLL
 
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "Get Form23 Liquidator details")
+                _UserSelection = Me.ShowMessageError(ex, "Get Form23 Liquidator details")
+            Finally
+                If objFormState17DALC IsNot Nothing Then objFormState17DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -278,10 +297,10 @@ Public Class Form23_BLL
     Function GetData_FormMGT14_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormMGT14_Gen = New DataSet
         Do
+            Dim objFormMGT14DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormMGT14DALC As New GetRemotClassObject
+                objFormMGT14DALC = New GetRemotClassObject
                 GetData_FormMGT14_Gen = objFormMGT14DALC.FormMGT14_GetData_FormMGT14_Gen(FYear, ID_tbl2, CompId)
-                objFormMGT14DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -295,7 +314,9 @@ Public Class Form23_BLL
 
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "Get MGT14 Data")
+                _UserSelection = Me.ShowMessageError(ex, "Get MGT14 Data")
+            Finally
+                If objFormMGT14DALC IsNot Nothing Then objFormMGT14DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -305,10 +326,10 @@ Public Class Form23_BLL
     Function GetDataAuthCap(ByVal CompId As Integer) As DataSet
         GetDataAuthCap = New DataSet
         Do
+            Dim objFormMGT14DALC As GetRemotClassObject = Nothing
             Try
-                Dim objFormMGT14DALC As New GetRemotClassObject
+                objFormMGT14DALC = New GetRemotClassObject
                 GetDataAuthCap = objFormMGT14DALC.FormMGT14_DALC_GetDataAuthCap(CompId)
-                objFormMGT14DALC.Dispose()
                 Exit Do
             Catch obj As Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -322,7 +343,9 @@ Public Class Form23_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, "Get MGT14 Data")
+                _UserSelection = Me.ShowMessageError(ex, "Get MGT14 Data")
+            Finally
+                If objFormMGT14DALC IsNot Nothing Then objFormMGT14DALC.Dispose()
             End Try
         Loop Until _UserSelection <> DialogResult.Retry
     End Function
@@ -335,7 +358,6 @@ Public Class Form23_BLL
             Try
                 _GetRemotObj = New GetRemotClassObject
                 DeleteRec = _GetRemotObj.FormMGT14_DALC_DeleteRec(id, CompId, webexception)
-                _GetRemotObj.Dispose()
                 Exit Do
             Catch sckerr As System.Net.Sockets.SocketException
                 _UserSelection = ShowMessageSrvConn()
@@ -352,6 +374,11 @@ Public Class Form23_BLL
             Catch ex As Exception
                 ' A Retry answer sends the delete again with the same id.
                 _UserSelection = ShowMessageError(ex, CapitalDir.ConstErrLogAddress)
+            Finally
+                If _GetRemotObj IsNot Nothing Then
+                    _GetRemotObj.Dispose()
+                    _GetRemotObj = Nothing
+                End If
             End Try
         Loop Until _UserSelection <> vbRetry
     End Function
