@@ -96,12 +96,12 @@ Public Class Form2_BLL
     Public Function Insert(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException, ByVal Data_Form2_ID As Integer, ByVal aList_Cash_DeletedID As ArrayList, ByVal aList_NonCash_DeletedID As ArrayList) As Integer
         Dim rid As Integer
         Do
+            imsgresult = DialogResult.None
             Try
                 obj_GetRemotClassObject = New GetRemotClassObject
                 ' webexception is passed ByRef, so the data layer can hand an error object back to
                 ' this method's caller.
                 rid = obj_GetRemotClassObject.Form2_Insert(aList, aList2, aList3, aList_2_Form3, CompId, webexception, Data_Form2_ID, aList_Cash_DeletedID, aList_NonCash_DeletedID)
-                obj_GetRemotClassObject.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 ' The server-connection dialog's answer sets the path: OK leads to the exit
                 ' prompt, any other answer is stored as is, and Retry repeats the remote call.
@@ -119,8 +119,13 @@ Public Class Form2_BLL
                 End If
             Catch ex As Exception
                 ' Shown with "Form2_Insert" as its source label; imsgresult is not changed here,
-                ' so the loop ends unless it already held Retry.
+                ' so the loop ends.
                 Me.ShowMessageError(ex, "Form2_Insert")
+            Finally
+                If obj_GetRemotClassObject IsNot Nothing Then
+                    obj_GetRemotClassObject.Dispose()
+                    obj_GetRemotClassObject = Nothing
+                End If
             End Try
         Loop While imsgresult = DialogResult.Retry
         Return rid
@@ -137,10 +142,14 @@ Public Class Form2_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 Dim obj_GetRemotClassObject As New W23ACDALC.GetRemotClassObject
-                ds = obj_GetRemotClassObject.Form2_DALC_GetData(Compid, FYear)
-                obj_GetRemotClassObject.Dispose()
+                Try
+                    ds = obj_GetRemotClassObject.Form2_DALC_GetData(Compid, FYear)
+                Finally
+                    obj_GetRemotClassObject.Dispose()
+                End Try
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -167,10 +176,14 @@ Public Class Form2_BLL
     Public Function GetData_Form2(ByVal Compid As Integer, ByVal _frmtype As String, ByVal ValueOfID As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 Dim obj_GetRemotClassObject As New W23ACDALC.GetRemotClassObject
-                ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2(Compid, _frmtype, ValueOfID)
-                obj_GetRemotClassObject.Dispose()
+                Try
+                    ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2(Compid, _frmtype, ValueOfID)
+                Finally
+                    obj_GetRemotClassObject.Dispose()
+                End Try
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -197,10 +210,14 @@ Public Class Form2_BLL
     Public Function GetData_Form2_Cash(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 Dim obj_GetRemotClassObject As New W23ACDALC.GetRemotClassObject
-                ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2_Cash(Compid)
-                obj_GetRemotClassObject.Dispose()
+                Try
+                    ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2_Cash(Compid)
+                Finally
+                    obj_GetRemotClassObject.Dispose()
+                End Try
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -227,10 +244,14 @@ Public Class Form2_BLL
     Public Function GetData_Form2_NonCash(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 Dim obj_GetRemotClassObject As New W23ACDALC.GetRemotClassObject
-                ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2_NonCash(Compid)
-                obj_GetRemotClassObject.Dispose()
+                Try
+                    ds = obj_GetRemotClassObject.Form2_DALC_GetDataForForm2_NonCash(Compid)
+                Finally
+                    obj_GetRemotClassObject.Dispose()
+                End Try
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -257,10 +278,14 @@ Public Class Form2_BLL
     Public Function GetData_FormPAS3_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 Dim obj_GetRemotClassObject As New W23ACDALC.GetRemotClassObject
-                ds = obj_GetRemotClassObject.Form2_GetData_FormPAS3_Gen(FYear, ID_tbl2, CompId)
-                obj_GetRemotClassObject.Dispose()
+                Try
+                    ds = obj_GetRemotClassObject.Form2_GetData_FormPAS3_Gen(FYear, ID_tbl2, CompId)
+                Finally
+                    obj_GetRemotClassObject.Dispose()
+                End Try
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -290,11 +315,11 @@ Public Class Form2_BLL
     Public Function DeleteRec(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Dim dr As Boolean
         Do
+            imsgresult = Windows.Forms.DialogResult.None
             Try
                 obj_GetRemotClassObject = New GetRemotClassObject
                 ' webexception is again passed ByRef so that any error object reaches the caller.
                 dr = obj_GetRemotClassObject.Form2_GetData_DeleteRec(id, CompId, webexception)
-                obj_GetRemotClassObject.Dispose()
             Catch SocketException As System.Net.Sockets.SocketException
                 imsgresult = ShowMessageSrvConn()
                 If imsgresult = Windows.Forms.DialogResult.OK Then
@@ -307,6 +332,11 @@ Public Class Form2_BLL
                 End If
             Catch ex As Exception
                 Me.ShowMessageError(ex, "Del_Form2_Data")
+            Finally
+                If obj_GetRemotClassObject IsNot Nothing Then
+                    obj_GetRemotClassObject.Dispose()
+                    obj_GetRemotClassObject = Nothing
+                End If
             End Try
         Loop While imsgresult = Windows.Forms.DialogResult.Retry
         Return dr
