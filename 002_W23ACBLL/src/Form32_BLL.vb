@@ -7,8 +7,8 @@ Public Class Form32_BLL
 #Region "Variable Declaration"
     ''' <summary>
     ''' DiaRes holds the last dialog answer and is the only value the Do loops test, so every method
-    ''' of this instance shares it. A call that leaves through Exit Do does not change it, and when
-    ''' a Try block ends any other way the loop test reads whatever value it holds at that moment.
+    ''' of this instance shares it. Each method clears it before each attempt, so when a Try block
+    ''' ends without Exit Do the loop test reads the answer given during that attempt.
     ''' </summary>
     Dim DiaRes As DialogResult
     ''' <summary>
@@ -118,22 +118,22 @@ Public Class Form32_BLL
         ' the DiaRes test decides whether the Try block runs again.
         Do
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
                 ' Each attempt builds a new remote object and stores it in the shared field rather
                 ' than in a local.
                 DALForm32 = New GetRemotClassObject
                 Insert = DALForm32.Form32_Insert(arrlistform32, arrlistform32_DirDtls, arrlistform32_NonDirDtls, _arrlist_OE_DelData, CompId, webexception)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 ' A SocketException means the server could not be reached. The user first sees the
-                ' server-connection prompt, and any answer other than Retry ends the loop with the
-                ' function's default result.
+                ' server-connection prompt: Retry runs the loop again, and any other answer leads
+                ' to the exit prompt.
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
-                    ' After a Retry answer the exit prompt follows. OK changes DiaRes to Abort so
+                    ' After any other answer the exit prompt follows. OK changes DiaRes to Abort so
                     ' the loop stops, and any other answer calls ExitApplication.
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -145,9 +145,14 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ' Any other exception is shown with message text looked up by a numeric key.
-                ' DiaRes is not set here, so the loop test uses the value left by an earlier
-                ' prompt.
+                ' DiaRes is not set here, so the loop test uses the value cleared at the start
+                ' of the attempt.
                 ShowMessageError(ex, GetMessageDescription(1))
+            Finally
+                If DALForm32 IsNot Nothing Then
+                    DALForm32.Dispose()
+                    DALForm32 = Nothing
+                End If
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -160,15 +165,15 @@ Public Class Form32_BLL
     Public Function updateresdate(ByVal CompId As Integer, ByVal hat As Hashtable) As Boolean
         Do
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
                 DALForm32 = New GetRemotClassObject
                 updateresdate = DALForm32.Form32_DALC_datereg(hat, CompId)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -180,6 +185,11 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(4894))
+            Finally
+                If DALForm32 IsNot Nothing Then
+                    DALForm32.Dispose()
+                    DALForm32 = Nothing
+                End If
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -191,18 +201,19 @@ Public Class Form32_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         GetData = New DataSet
         Do
+            ' This local GetRemotClassObject hides the class field, which stays untouched in
+            ' this method.
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                ' This local GetRemotClassObject hides the class field, which stays untouched in
-                ' this method.
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData = DALForm32.Form32_DALC_GetData(Compid, FYear)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -214,6 +225,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(4921))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -225,16 +238,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32(ByVal Compid As Integer, ByVal _frmtype As String, ByVal ValueOfID As Integer) As DataSet
         GetData_Form32 = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32 = DALForm32.Form32_DALC_GetDataForForm32(Compid, _frmtype, ValueOfID)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -246,6 +260,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(4921))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -257,16 +273,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32_DirDtls(ByVal Compid As Integer, ByVal Data_Form32_ID As Integer) As DataSet
         GetData_Form32_DirDtls = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32_DirDtls = DALForm32.Form32_DALC_GetDataForForm32_DirDtls(Compid, Data_Form32_ID)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -278,6 +295,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(4948))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -289,16 +308,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32_GetDataDirectorReport(ByVal Compid As Integer) As DataSet
         GetData_Form32_GetDataDirectorReport = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32_GetDataDirectorReport = DALForm32.Form32_DALC_GetDataDirectorReport(Compid)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -310,6 +330,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5007))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -321,16 +343,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32_NonDirDtls(ByVal Compid As Integer, ByVal Data_Form32_ID As Integer) As DataSet
         GetData_Form32_NonDirDtls = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32_NonDirDtls = DALForm32.Form32_DALC_GetDataForForm32_NonDirDtls(Compid, Data_Form32_ID)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -342,6 +365,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5080))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -353,16 +378,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32_OthrEntities(ByVal Compid As Integer, ByVal Data_Form32_ID As Integer, ByVal Data_DIR_ID As Integer) As DataSet
         GetData_Form32_OthrEntities = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32_OthrEntities = DALForm32.Form32_DALC_GetDataForForm32_OthrEntities(Compid, Data_Form32_ID, Data_DIR_ID)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -374,6 +400,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5157))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -385,16 +413,17 @@ Public Class Form32_BLL
     Public Function GetData_Form32MBP_OthrEntities(ByVal id As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form32MBP_OthrEntities = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_Form32MBP_OthrEntities = DALForm32.Form32_DALC_GetDataForMBP_OthrEntities(id, Compid)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -406,6 +435,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5232))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -417,16 +448,17 @@ Public Class Form32_BLL
     Public Function GetData_FormDIR12_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormDIR12_Gen = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetData_FormDIR12_Gen = DALForm32.FormDIR12_GetData_FormDIR12_Gen(FYear, ID_tbl2, CompId)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -438,6 +470,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5293))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -448,16 +482,17 @@ Public Class Form32_BLL
     ''' </summary>
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer) As Boolean
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
+                DiaRes = Windows.Forms.DialogResult.None
 
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 CheckRecordExist = DALForm32.Form32_CheckRecordExist(FYear, CompId)
-                DALForm32.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -469,6 +504,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(3879))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -482,14 +519,15 @@ Public Class Form32_BLL
 
         GetMasterdata = New DataSet
         Do
+            Dim DALForm32 As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim DALForm32 As New W23ACDALC.GetRemotClassObject
+                DiaRes = Windows.Forms.DialogResult.None
+                DALForm32 = New W23ACDALC.GetRemotClassObject
                 GetMasterdata = DALForm32.Form32_DALC_GetMasterdata(CompId, FYear)
-                DALForm32.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -501,6 +539,8 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(3912))
+            Finally
+                If DALForm32 IsNot Nothing Then DALForm32.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
 
@@ -514,13 +554,13 @@ Public Class Form32_BLL
     Public Function DeleteRec(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
             Try
+                DiaRes = Windows.Forms.DialogResult.None
                 DALForm32 = New GetRemotClassObject
                 DeleteRec = DALForm32.Form32_DALC_DeleteRec(id, CompId, webexception)
-                DALForm32.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -532,6 +572,11 @@ Public Class Form32_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(52))
+            Finally
+                If DALForm32 IsNot Nothing Then
+                    DALForm32.Dispose()
+                    DALForm32 = Nothing
+                End If
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
