@@ -12,8 +12,8 @@ Public Class Form5_BLL
 #Region "Variable Declaration"
     ''' <summary>
     ''' DiaRes is the only value the Do loops test, and every method of this instance shares it. An
-    ''' exception other than SocketException leaves it unchanged, so the loop test reads whatever
-    ''' value it held before.
+    ''' exception other than SocketException sets it to Abort, so the loop stops after that
+    ''' message.
     ''' </summary>
     Dim DiaRes As DialogResult
     ''' <summary>
@@ -79,15 +79,14 @@ Public Class Form5_BLL
 
                 DALForm5 = New GetRemotClassObject
                 Insert = DALForm5.Form5_Insert(arrlistform5, arrlistform5_2, CompId, webexception)
-                DALForm5.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
-                ' When the server is unreachable, any answer other than Retry ends the loop. After
-                ' Retry the exit prompt decides: OK sets Abort and stops the loop, and any other
+                ' When the server is unreachable, Retry repeats the call. After any other answer
+                ' the exit prompt decides: OK sets Abort and stops the loop, and any other
                 ' answer calls ExitApplication.
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -100,6 +99,10 @@ Public Class Form5_BLL
             Catch ex As Exception
                 ' Any other exception is shown with message text looked up by a numeric key.
                 ShowMessageError(ex, GetMessageDescription(1))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
+                DALForm5 = Nothing
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -111,16 +114,16 @@ Public Class Form5_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         GetData = New DataSet
         Do
+            Dim DALForm5 As W23ACDALC.GetRemotClassObject = Nothing
             Try
 
-                Dim DALForm5 As New W23ACDALC.GetRemotClassObject
+                DALForm5 = New W23ACDALC.GetRemotClassObject
                 GetData = DALForm5.Form5_DALC_GetData(Compid, FYear)
-                DALForm5.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -132,6 +135,9 @@ Public Class Form5_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5350))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -143,16 +149,16 @@ Public Class Form5_BLL
     Public Function GetData_Form5(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         GetData_Form5 = New DataSet
         Do
+            Dim DALForm5 As W23ACDALC.GetRemotClassObject = Nothing
             Try
 
-                Dim DALForm5 As New W23ACDALC.GetRemotClassObject
+                DALForm5 = New W23ACDALC.GetRemotClassObject
                 GetData_Form5 = DALForm5.Form5_DALC_GetDataForForm5(Compid, _frmtype, ValueOfID)
-                DALForm5.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -164,6 +170,9 @@ Public Class Form5_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5350))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -175,16 +184,16 @@ Public Class Form5_BLL
     Public Function GetData_FormSH7_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormSH7_Gen = New DataSet
         Do
+            Dim DALForm5 As W23ACDALC.GetRemotClassObject = Nothing
             Try
 
-                Dim DALForm5 As New W23ACDALC.GetRemotClassObject
+                DALForm5 = New W23ACDALC.GetRemotClassObject
                 GetData_FormSH7_Gen = DALForm5.Form5_GetData_FormSH7_Gen(FYear, ID_tbl2, CompId)
-                DALForm5.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
                         DiaRes = Windows.Forms.DialogResult.Abort
@@ -195,6 +204,9 @@ Public Class Form5_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(5375))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -205,16 +217,16 @@ Public Class Form5_BLL
     ''' </summary>
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer) As Boolean
         Do
+            Dim DALForm5 As W23ACDALC.GetRemotClassObject = Nothing
             Try
 
-                Dim DALForm5 As New W23ACDALC.GetRemotClassObject
+                DALForm5 = New W23ACDALC.GetRemotClassObject
                 CheckRecordExist = DALForm5.Form5_CheckRecordExist(FYear, CompId)
-                DALForm5.Dispose()
                 Exit Do
 
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -226,6 +238,9 @@ Public Class Form5_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(3879))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
@@ -240,11 +255,10 @@ Public Class Form5_BLL
             Try
                 DALForm5 = New GetRemotClassObject
                 DeleteRec = DALForm5.Form5_DeleteRec(id, CompId, webexception)
-                DALForm5.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 DiaRes = ShowMessageSrvConn()
-                If DiaRes = Windows.Forms.DialogResult.Retry Then
+                If DiaRes <> Windows.Forms.DialogResult.Retry Then
 
                     DiaRes = ShowMessageExit()
                     If DiaRes = Windows.Forms.DialogResult.OK Then
@@ -256,6 +270,10 @@ Public Class Form5_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, GetMessageDescription(52))
+                DiaRes = Windows.Forms.DialogResult.Abort
+            Finally
+                If DALForm5 IsNot Nothing Then DALForm5.Dispose()
+                DALForm5 = Nothing
             End Try
         Loop While DiaRes = Windows.Forms.DialogResult.Retry
     End Function
