@@ -15,9 +15,8 @@ Public Class Form8_BLL
 
     Inherits bll_UtilFunction
     ''' <summary>
-    ''' Holds the last prompt answer and is the loop test in every remote call. As a field it keeps
-    ''' its value between calls, so after a non-socket error the loop repeats only if an earlier
-    ''' connection prompt left it at DialogResult.Yes (6).
+    ''' Holds the last prompt answer and is the loop test in every remote call. A non-socket error
+    ''' sets it to -1, so the loop ends there whatever an earlier connection prompt left in it.
     ''' </summary>
     Private varRslt As DialogResult
 
@@ -76,12 +75,12 @@ Public Class Form8_BLL
     ''' </summary>
     Public Function Insert(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Integer
         Do
+            objDALC = Nothing
             Try
                 objDALC = New GetRemotClassObject
                 ' webexception is passed ByRef straight through, so whatever the remote call sets
                 ' in it reaches the caller.
                 Dim _Count As Integer = objDALC.Form8_Insert(obj_Form8List, obj_Form8_2List, obj_Tbl_RankList, obj_Tbl_docCompanyList, CompId, webexception)
-                objDALC.Dispose()
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -95,9 +94,11 @@ Public Class Form8_BLL
                     End If
                 End If
             Catch Ex As Exception
-                ' Other errors are only reported; whether the call runs again depends on the value
-                ' varRslt already holds.
+                ' Other errors are only reported, and the call does not run again.
                 ShowMessageError(Ex, msg1)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
     End Function
@@ -109,11 +110,11 @@ Public Class Form8_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            ' This local hides the objDALC field, so read methods never change the field.
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                ' This local hides the objDALC field, so read methods never change the field.
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form8_DALC_GetData(Compid, FYear)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -126,6 +127,9 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg5)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -136,11 +140,11 @@ Public Class Form8_BLL
     Public Function GetData_Form8(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form8_DALC_GetDataForForm8(Compid, _frmtype, ValueOfID)
 
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -153,6 +157,9 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg5)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -164,10 +171,10 @@ Public Class Form8_BLL
     Public Function GetData_FormCHG1_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form8_GetData_FormCHG1_Gen(FYear, ID_tbl2, CompId)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -180,6 +187,9 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg7)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -193,10 +203,10 @@ Public Class Form8_BLL
     ''' </summary>
     Public Function DeleteRec(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            objDALC = Nothing
             Try
                 objDALC = New GetRemotClassObject
                 Dim rsl As Boolean = objDALC.Form8_DeleteRec(id, CompId, webexception)
-                objDALC.Dispose()
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -209,16 +219,19 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg13)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
 
     End Function
     Public Function DeleteRank(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            objDALC = Nothing
             Try
                 objDALC = New GetRemotClassObject
                 Dim rsl As Boolean = objDALC.Form8_DeleteRanK(id, CompId, webexception)
-                objDALC.Dispose()
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -231,6 +244,9 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg9)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
 
@@ -238,10 +254,10 @@ Public Class Form8_BLL
 
     Public Function Deletedoc(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            objDALC = Nothing
             Try
                 objDALC = New GetRemotClassObject
                 Dim rsl As Boolean = objDALC.Form8_Deletedoc(id, CompId, webexception)
-                objDALC.Dispose()
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -254,6 +270,9 @@ Public Class Form8_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg10)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
 
