@@ -87,7 +87,6 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 ' connection uses a new object rather than the one that failed.
                 objRemoteClass = New GetRemotClassObject
                 RetVal = CInt(objRemoteClass.FormADT_1_Insert(Data_MasterFormADT_1List, Data_FormADT_1List, Data_ADT1_AuditorDetailsList, CompId, webexception))
-                objRemoteClass.Dispose()
                 ' A successful call leaves the loop here, so MsgResult is not read on the
                 ' success path.
                 Exit Do
@@ -109,11 +108,16 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                     End If
                 End If
             Catch ex As Exception
-                ' Other errors are shown with this tag and leave MsgResult unchanged, so
-                ' whether the loop repeats depends on whatever the last connection prompt left
-                ' in the field.
+                ' Other errors are shown with this tag and clear MsgResult, so the loop ends
+                ' after the message is shown.
                 ShowMessageError(ex, "BLL")
+                MsgResult = Windows.Forms.DialogResult.None
 
+            Finally
+                If objRemoteClass IsNot Nothing Then
+                    objRemoteClass.Dispose()
+                    objRemoteClass = Nothing
+                End If
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return RetVal
@@ -128,11 +132,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetMaster_Form_ADT1(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.Form_ADT1_DALC_GetMaster_Form_ADT(Compid, FYear)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -148,6 +152,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "182")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -160,11 +167,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetMasterdata(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormADT_1_GetMasterdata(Compid)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -178,6 +185,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "27")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -189,11 +199,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function datafrmRepotaddt(ByVal Compid As Integer, ByVal Id As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormADT_1_DALC_datafrmRepotaddt(Compid, Id)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -209,6 +219,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "182")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -220,11 +233,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetfrmRepot(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormADT_1_DALC_GetfrmRepot(Compid)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -240,6 +253,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "182")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -258,11 +274,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetFrom_ADT1(ByVal Compid As Integer, ByVal masterId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormADT_1_DALC_FormADT1(Compid, masterId)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -278,6 +294,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "182")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -290,11 +309,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetFrom_ADT1xml(ByVal FYear As Integer, ByVal Compid As Integer, ByVal masterId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.Form_ADT1_DALC_GetMaster_Form_ADTXML(FYear, Compid, masterId)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -310,6 +329,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "182")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -325,7 +347,6 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
             Try
                 objRemoteClass = New GetRemotClassObject
                 RetVal = objRemoteClass.Form_ADT1_DALC_DeleteRec(id, CompID, webexception)
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -341,6 +362,12 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "62")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then
+                    objRemoteClass.Dispose()
+                    objRemoteClass = Nothing
+                End If
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return RetVal
@@ -354,11 +381,11 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
     Public Function GetFromReoprt(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.Form_ADT1_DALC_AuditorReport(Compid)
 
-                objRemoteClass.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -374,6 +401,9 @@ Partial Public Class FormADT1_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "170")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
