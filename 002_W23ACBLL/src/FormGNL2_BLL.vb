@@ -64,6 +64,7 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 objRemoteClass = New GetRemotClassObject
                 RetVal = objRemoteClass.FormGNL2_Insert(Data_FormGNL2_List, Data_FormGNL2_2_List, CompId, webexception)
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' If the user answers Retry, MsgResult holds Retry and the loop runs the call
@@ -81,10 +82,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                     End If
                 End If
             Catch ex As Exception
-                ' Other exceptions are reported and leave MsgResult as it was, so the loop
-                ' condition reads the value left by an earlier connection prompt.
+                ' Other exceptions are reported and clear MsgResult, so the loop ends.
                 ShowMessageError(ex, "BLL")
+                MsgResult = Windows.Forms.DialogResult.None
 
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
+                objRemoteClass = Nothing
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return RetVal
@@ -98,11 +102,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer, ByVal Formtype As String) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormGNL2_DALC_GetData(Compid, FYear, Formtype)
 
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -117,6 +123,9 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "FormGNL2")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -130,11 +139,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                                      Optional ByVal ValueOfID As Integer = -1) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormGNL2_DALC_GetDataForFormGNL2(Compid, _frmtype, ValueOfID)
 
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -149,6 +160,9 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "FormGNL2")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -162,11 +176,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
     Public Function GetData_FormGNL2_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormGNL2_GetData_FormGNL2_Gen(FYear, ID_tbl2, CompId)
 
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -180,6 +196,9 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "FormGNL2")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -193,11 +212,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer, ByVal Formtype As String) As Boolean
         Dim RetVal As Boolean
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject()
+                objRemoteClass = New GetRemotClassObject()
                 RetVal = objRemoteClass.FormGNL2_CheckRecordExist(FYear, CompId, Formtype)
 
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -212,6 +233,9 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "126")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return RetVal
@@ -225,11 +249,13 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
         Dim ds As New DataSet
 
         Do
+            Dim objRemoteClass As GetRemotClassObject = Nothing
             Try
-                Dim objRemoteClass As New GetRemotClassObject
+                objRemoteClass = New GetRemotClassObject
                 ds = objRemoteClass.FormGNL2_DALC_GetMasterdata(CompId, FYear)
 
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -244,6 +270,9 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "27")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -260,6 +289,7 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 objRemoteClass = New GetRemotClassObject
                 RetVal = objRemoteClass.FormGNL2_DALC_DeleteRec(id, CompId, webexception)
                 objRemoteClass.Dispose()
+                objRemoteClass = Nothing
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MsgResult = ShowMessageSrvConn()
@@ -274,6 +304,10 @@ Partial Public Class FormGNL2_BLL : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "62")
+                MsgResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemoteClass IsNot Nothing Then objRemoteClass.Dispose()
+                objRemoteClass = Nothing
             End Try
         Loop While MsgResult = Windows.Forms.DialogResult.Retry
         Return RetVal
