@@ -16,8 +16,8 @@ Public Class FormMGtAdditional_BLL
 
 #Region "PRIVATE USE ONLY"
     ''' <summary>
-    ''' Each retry loop repeats while this equals Retry, so an answer left by an earlier call
-    ''' also decides whether a later non-socket failure repeats.
+    ''' Each retry loop repeats while this equals Retry; a non-socket failure sets it from the
+    ''' error dialog's answer.
     ''' </summary>
     Private msgResult As DialogResult                                                                      'MsgBox Result Variable
     Private errorLog As BrasatiaException.BrasatiaException                                                   'ErrorLog Class
@@ -71,15 +71,14 @@ Public Class FormMGtAdditional_BLL
 #Region "Save Data "
     ''' <summary>
     ''' Returns the service's Boolean for all staged wrappers, or False if the loop ends after a
-    ''' failure; non-socket errors show a save message and repeat only if msgResult still holds
-    ''' Retry.
+    ''' failure; non-socket errors show a save message and repeat only if that message is
+    ''' answered with Retry.
     ''' </summary>
     Public Function Insert(ByRef webex As BrasatiaException.BrasatiaException, ByVal compId As Integer) As Boolean
         Do
             Try
                 remoteObj = New GetRemotClassObject
                 Insert = remoteObj.FormAdditional_DALC_Insert(entityList, webex, compId)
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 ' Cancel here leads to the exit prompt, where Cancel means retry and any other
                 ' answer calls ExitApplication.
@@ -95,7 +94,11 @@ Public Class FormMGtAdditional_BLL
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_Err_SaveData))
+                msgResult = result
                 Continue Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -110,10 +113,10 @@ Public Class FormMGtAdditional_BLL
     Public Function GetFrom_Additional(ByVal Compid As Integer, ByVal Fyear As Integer) As DataSet
         Dim fno As New DataSet
         Do
+            Dim GetadditionalObj As GetRemotClassObject = Nothing
             Try
-                Dim GetadditionalObj As New GetRemotClassObject
+                GetadditionalObj = New GetRemotClassObject
                 fno = GetadditionalObj.FormAdd_DALC_GetRecord(Compid, Fyear)
-                GetadditionalObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -126,8 +129,10 @@ Public Class FormMGtAdditional_BLL
                 End If
                 Continue Do
             Catch ex As Exception
-                Call ShowMessageError(ex, appMsg(msg_err_GetData))
+                msgResult = ShowMessageError(ex, appMsg(msg_err_GetData))
                 Continue Do
+            Finally
+                If GetadditionalObj IsNot Nothing Then GetadditionalObj.Dispose()
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -143,10 +148,10 @@ Public Class FormMGtAdditional_BLL
     ''' </summary>
     Public Function DeleteFrom_Additional(ByVal Id As Integer, ByVal Compid As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            Dim dellObj As GetRemotClassObject = Nothing
             Try
-                Dim dellObj As New GetRemotClassObject
+                dellObj = New GetRemotClassObject
                 DeleteFrom_Additional = dellObj.FormAdd_DALC_DeleteAdd(Id, Compid, webexception)
-                dellObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -160,7 +165,10 @@ Public Class FormMGtAdditional_BLL
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_err_DeleteData))                  'Msg_err_DeleteData
+                msgResult = result
                 Continue Do
+            Finally
+                If dellObj IsNot Nothing Then dellObj.Dispose()
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
