@@ -13,8 +13,8 @@ Public Class FormNoINC_BLL
     Inherits bll_UtilFunction
     ''' <summary>
     ''' Last dialog answer, shared by every retry loop in the class and kept between calls. Each
-    ''' loop repeats only while this field equals Retry. A call that succeeds, or that fails with an
-    ''' error other than a socket error, leaves the field as it was.
+    ''' loop repeats only while this field equals Retry. Every method clears it at the start of
+    ''' each attempt, so only a Retry answered during that attempt repeats the call.
     ''' </summary>
     Dim msgResult As DialogResult
     ''' <summary>
@@ -169,13 +169,14 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Insert(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
             Try
                 ' Each attempt gets a new remote object, so a retry does not reuse the object
                 ' whose call failed.
+                remoteObject = Nothing
                 remoteObject = New GetRemotClassObject()
 
                 Insert = remoteObject.FormINC_Insert(formIncList, CompId, webexception)
-                remoteObject.Dispose()
             Catch ex As SocketException
                 ' On a socket failure the user answers the server connection prompt. A Retry
                 ' answer falls through to the loop test, which repeats the call.
@@ -195,9 +196,11 @@ Public Class FormNoINC_BLL
                     End If
                 End If
             Catch exp As Exception
-                ' Other errors only show a message. The loop test still reads msgResult, so the
-                ' call repeats only if Retry is left over from an earlier answer.
+                ' Other errors only show a message. msgResult was cleared at the start of this
+                ' attempt, so the loop ends.
                 ShowMessageError(exp, C_MSG.SaveMessage)
+            Finally
+                If remoteObject IsNot Nothing Then remoteObject.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
 
@@ -208,11 +211,12 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function InsertAdddir(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
             Try
+                remoteObject = Nothing
                 remoteObject = New GetRemotClassObject()
 
                 InsertAdddir = remoteObject.FormINC_Insertadddir(presentAddressList, CompId, webexception)
-                remoteObject.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -225,6 +229,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 Me.ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If remoteObject IsNot Nothing Then remoteObject.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
 
@@ -235,11 +241,12 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function InsertAdddetails(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
             Try
+                remoteObject = Nothing
                 remoteObject = New GetRemotClassObject()
 
                 InsertAdddetails = remoteObject.FormINC_Insertdetails(directorInfoList, CompId, webexception)
-                remoteObject.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -252,6 +259,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 Me.ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If remoteObject IsNot Nothing Then remoteObject.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
 
@@ -263,11 +272,12 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Insert29(ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
             Try
+                remoteObject = Nothing
                 remoteObject = New GetRemotClassObject()
 
                 Insert29 = remoteObject.FormINC_Insert29(formIncList, articalsList, directorList, CompId, webexception)
-                remoteObject.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -280,6 +290,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.IncMessage)
+            Finally
+                If remoteObject IsNot Nothing Then remoteObject.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -290,10 +302,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_INC29(ByVal Compid As Integer) As DataSet
         GetFrom_INC29 = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_INC29 = objDataReader.FormINC_DALC_FormINC29(Compid)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -306,6 +319,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -316,10 +331,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_INC29XML(ByVal Compid As Integer, ByVal Fyear As Integer) As DataSet
         GetFrom_INC29XML = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_INC29XML = objDataReader.FormINC_DALC_From_INC29XML(Compid, Fyear)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -332,18 +348,21 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
     Public Function GetFrom_dir(ByVal Compid As Integer) As DataSet
         GetFrom_dir = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 ' Issues the same remote call as GetFrom_INC29, so for one Compid both methods
                 ' return the same data.
                 GetFrom_dir = objDataReader.FormINC_DALC_FormINC29(Compid)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -356,6 +375,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -365,12 +386,13 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Insertsub(ByVal Compid As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 ' The remote object here is a local rather than the shared field, and it is
-                ' disposed only on the normal path.
+                ' disposed when the attempt ends.
                 Insertsub = objDataReader.FormINC_Insertsub(subscriberList, Compid, webexception)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -383,6 +405,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -392,10 +416,11 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Updatesub(ByVal Compid As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 Updatesub = objDataReader.FormINC_Updatesub(subscriberList, Compid, webexception)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -408,6 +433,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -417,11 +444,12 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Deletesubscriber(ByVal Id As Integer, ByVal Compid As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
 
                 Deletesubscriber = objDataReader.FormINC_Deletesubscriber(Id, Compid, webexception)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -434,6 +462,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
 
@@ -446,10 +476,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_Nomination(ByVal Compid As Integer, ByVal Id As Integer) As DataSet
         GetFrom_Nomination = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_Nomination = objDataReader.FormINC_DALC_Nominationdata(Compid, Id)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -462,6 +493,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.InserMessage)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -472,10 +505,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_allNomination(ByVal Compid As Integer) As DataSet
         GetFrom_allNomination = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_allNomination = objDataReader.FormINC_DALC_allNominationdata(Compid)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -488,6 +522,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.InserMessage)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -499,10 +535,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_dirlist(ByVal Compid As Integer, ByVal Id As Integer) As DataSet
         GetFrom_dirlist = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_dirlist = objDataReader.FormINC_DALC_adddir(Compid, Id)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -515,6 +552,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -525,10 +564,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_Adddetails(ByVal Compid As Integer, ByVal Id As Integer) As DataSet
         GetFrom_Adddetails = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_Adddetails = objDataReader.FormINC_DALC_adddetails(Compid, Id)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -541,6 +581,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.SaveMessage)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -553,10 +595,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_INC(ByVal Compid As Integer, ByVal masterId As Integer) As DataSet
         GetFrom_INC = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_INC = objDataReader.FormINC_DALC_FormINC(Compid, masterId)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -569,18 +612,21 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.SetRemoteValues)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
     Public Function GetFrom_INCMaster(ByVal Compid As Integer, ByVal Fyear As Integer) As DataSet
         GetFrom_INCMaster = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 ' Fyear goes where GetFrom_INC passes masterId, so the remote method receives it
                 ' as that same second argument.
                 GetFrom_INCMaster = objDataReader.FormINC_DALC_FormINC(Compid, Fyear)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -593,6 +639,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.SetRemoteValues)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -603,10 +651,11 @@ Public Class FormNoINC_BLL
     Public Function GetFrom_main(ByVal Compid As Integer) As DataSet
         GetFrom_main = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetFrom_main = objDataReader.FormINC_DALC_FormMain(Compid)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -619,6 +668,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -629,10 +680,11 @@ Public Class FormNoINC_BLL
     Public Function GetMasterdata(ByVal Compid As Integer) As DataSet
         GetMasterdata = New DataSet
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 GetMasterdata = objDataReader.FormINC_GetMasterdata(Compid)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -645,6 +697,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.Messg_Default)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -654,10 +708,11 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function deleteArtcals(ByVal Compid As Integer, ByVal Id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 deleteArtcals = objDataReader.FormINC_DALC_deleteArtcals(Compid, Id, webexception)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -670,6 +725,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.DeleteMessage)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -679,10 +736,11 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function deleteArtcalsall(ByVal Compid As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
+            Dim objDataReader As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDataReader As New W23ACDALC.GetRemotClassObject()
+                objDataReader = New W23ACDALC.GetRemotClassObject()
                 deleteArtcalsall = objDataReader.FormINC_DALC_deleteArtcalsall(Compid, webexception)
-                objDataReader.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -695,6 +753,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.DeleteMessage)
+            Finally
+                If objDataReader IsNot Nothing Then objDataReader.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
@@ -704,11 +764,12 @@ Public Class FormNoINC_BLL
     ''' </summary>
     Public Function Deleteadddetails(ByVal id As Integer, ByVal CompID As Integer) As Boolean
         Do
+            msgResult = Windows.Forms.DialogResult.None
             Try
+                remoteObject = Nothing
                 remoteObject = New GetRemotClassObject()
                 ' Uses the shared remoteObject field, which is replaced on every attempt.
                 Deleteadddetails = remoteObject.GenINC29_Deleteadddetails(id, CompID)
-                remoteObject.Dispose()
             Catch ex As SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Yes Then
@@ -721,6 +782,8 @@ Public Class FormNoINC_BLL
                 End If
             Catch exp As Exception
                 ShowMessageError(exp, C_MSG.DeleteMessage)
+            Finally
+                If remoteObject IsNot Nothing Then remoteObject.Dispose()
             End Try
         Loop Until msgResult <> Windows.Forms.DialogResult.Retry
     End Function
