@@ -14,9 +14,9 @@ Public Class Form_DPT3_BLL
 
     Inherits bll_UtilFunction
     ''' <summary>
-    ''' The loop test of every remote call. As a field it keeps its value between calls, so a
-    ''' non-socket error repeats the call only if an earlier connection prompt left it at
-    ''' DialogResult.Yes (6).
+    ''' The loop test of every remote call. As a field it keeps its value between calls; a
+    ''' non-socket error sets it to -1, so the loop ends there whatever an earlier connection
+    ''' prompt left in it.
     ''' </summary>
     Private varRslt As DialogResult
 
@@ -75,7 +75,6 @@ Public Class Form_DPT3_BLL
                 ' The master list goes first, ahead of the form and deposit lists, and
                 ' webexception is passed ByRef so the caller sees what the remote call sets.
                 Dim _Count As Integer = objDALC.Form_DPT3_Insert(objListMasterFrm_DPT3, objListForm_DPT3, objDepositAmountListFrm_DPT3, CompId, webexception)
-                objDALC.Dispose()
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -89,8 +88,12 @@ Public Class Form_DPT3_BLL
                     End If
                 End If
             Catch Ex As Exception
-                ' A non-socket error shows msg1 and does not reset varRslt.
+                ' A non-socket error shows msg1 and sets varRslt so the loop stops.
                 ShowMessageError(Ex, msg1)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
+                objDALC = Nothing
             End Try
         Loop Until (varRslt <> 6)
     End Function
@@ -102,12 +105,12 @@ Public Class Form_DPT3_BLL
     Public Function GetFrom_DPT3(ByVal Compid As Integer, ByVal masterId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            ' A local variable hides the objDALC field, so read methods leave the field as it
+            ' was.
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                ' A local variable hides the objDALC field, so read methods leave the field as it
-                ' was.
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_DPT3_DALC_GetFrom_DPT3(Compid, masterId)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -120,6 +123,9 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg34)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -128,10 +134,10 @@ Public Class Form_DPT3_BLL
     Public Function GetDataRecordMaster(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.FormDPT3_DALC_GetDataRecordMaster(Compid)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -144,6 +150,9 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg21)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -156,10 +165,10 @@ Public Class Form_DPT3_BLL
     Public Function GetMaster_Form_DPT3(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_DPT3_DALC_GetMaster_Form_DPT3(Compid, FYear)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -172,7 +181,10 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg38)
+                varRslt = -1
 
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -181,10 +193,10 @@ Public Class Form_DPT3_BLL
     Public Function GetMasterdata(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_DPT3_GetMasterdata(Compid)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -197,6 +209,9 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg141)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -208,10 +223,10 @@ Public Class Form_DPT3_BLL
     Public Function GetDPT3dataXml(ByVal FYear As Integer, ByVal masterId As Integer, ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_DPT3_DALC_GetMaster_Form_DPT3XML(FYear, masterId, Compid)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -224,7 +239,10 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg40)
+                varRslt = -1
 
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -238,7 +256,6 @@ Public Class Form_DPT3_BLL
             Try
                 objDALC = New GetRemotClassObject
                 Dim isDeleted As Boolean = objDALC.FormDPT3_DALC_DeleteRec(id, CompID, webexception)
-                objDALC.Dispose()
                 Return isDeleted
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -251,7 +268,11 @@ Public Class Form_DPT3_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg13)
+                varRslt = -1
 
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
+                objDALC = Nothing
             End Try
         Loop Until (varRslt <> 6)
     End Function
