@@ -12,7 +12,7 @@ Public Class Form_MGT15_BLL
     Inherits bll_UtilFunction
     ''' <summary>
     ''' As a field, it carries the last prompt answer into later calls; a value of 6 makes the loop
-    ''' run again.
+    ''' run again, and a non-socket error sets it to -1 so the loop ends there.
     ''' </summary>
     Private varRslt As DialogResult
     Public Data_From_MGT15 As FormNo15
@@ -47,7 +47,6 @@ Public Class Form_MGT15_BLL
                 ' webexception is passed ByRef, so the caller receives whatever the remote call
                 ' sets.
                 Dim _Count As Integer = objDALC.Form_MGT_15_Insert(objListForm_MGT15, CompId, webexception)
-                objDALC.Dispose()
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -60,6 +59,12 @@ Public Class Form_MGT15_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg1)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then
+                    objDALC.Dispose()
+                    objDALC = Nothing
+                End If
             End Try
         Loop Until (varRslt <> 6)
     End Function
@@ -70,10 +75,10 @@ Public Class Form_MGT15_BLL
     Public Function GetData(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_mgt15_DALC_GetFrom_mgt15(Compid)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -86,6 +91,9 @@ Public Class Form_MGT15_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg37)
+                varRslt = -1
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
@@ -96,10 +104,10 @@ Public Class Form_MGT15_BLL
     Public Function GetDataXML(ByVal Fyear As Integer, ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objDALC As GetRemotClassObject = Nothing
             Try
-                Dim objDALC As New GetRemotClassObject
+                objDALC = New GetRemotClassObject
                 ds = objDALC.Form_mgt15_DALC_GetFromXML(Fyear, Compid)
-                objDALC.Dispose()
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
@@ -112,7 +120,10 @@ Public Class Form_MGT15_BLL
                 End If
             Catch Ex As Exception
                 ShowMessageError(Ex, msg37)
+                varRslt = -1
 
+            Finally
+                If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
         Loop Until (varRslt <> 6)
         Return ds
