@@ -39,8 +39,11 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                 ' A new remote object is made on each attempt, so a retry never reuses the one
                 ' that failed.
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                Insert = objGetRemote.Insert_Form_SH2(arn_From_SH2, CompId, webexception)
-                objGetRemote.Dispose()
+                Try
+                    Insert = objGetRemote.Insert_Form_SH2(arn_From_SH2, CompId, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 ' Answers other than Abort are kept: Retry repeats the call and anything else ends
@@ -56,8 +59,9 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                     End If
                 End If
             Catch exc As Exception
-                ' Non-socket errors are only reported here and do not change result.
+                ' Non-socket errors are reported here and end the loop.
                 ShowMessageError(exc, Nothing)
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -67,8 +71,11 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                GetData_Form_SH2 = objGetRemote.GetData_Form_SH2(DateFrom, DateTO, compId)
-                objGetRemote.Dispose()
+                Try
+                    GetData_Form_SH2 = objGetRemote.GetData_Form_SH2(DateFrom, DateTO, compId)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -82,6 +89,7 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(5613))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -92,8 +100,11 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                DeleteRec = objGetRemote.Form_SH2_DALC_DeleteRec(id, CompID, webexception)
-                objGetRemote.Dispose()
+                Try
+                    DeleteRec = objGetRemote.Form_SH2_DALC_DeleteRec(id, CompID, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -107,6 +118,7 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -117,8 +129,11 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                DeleteRecEx = objGetRemote.Form_SH2_DALC_DeleteRecEX(AlistId, CompID, webexception)
-                objGetRemote.Dispose()
+                Try
+                    DeleteRecEx = objGetRemote.Form_SH2_DALC_DeleteRecEX(AlistId, CompID, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -132,6 +147,7 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -142,8 +158,11 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                RecordExist = objGetRemote.Form_SH2_DALC_Exist(CompId)
-                objGetRemote.Dispose()
+                Try
+                    RecordExist = objGetRemote.Form_SH2_DALC_Exist(CompId)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -157,6 +176,7 @@ Public Class Form_SH2_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(2126))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
