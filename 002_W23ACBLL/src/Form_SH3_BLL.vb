@@ -37,8 +37,11 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                Insert = objGetRemote.Insert_Form_SH3(arn_From_SH3, CompId, webexception)
-                objGetRemote.Dispose()
+                Try
+                    Insert = objGetRemote.Insert_Form_SH3(arn_From_SH3, CompId, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 ' Reached only after both the call and Dispose succeed. Without it, a Retry still
                 ' held in result would repeat a call that had already worked.
                 Exit Do
@@ -57,6 +60,7 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, Nothing)
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -67,8 +71,11 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                GetData_Form_SH3 = objGetRemote.GetData_Form_SH3(DateFrom, DateTO, compId)
-                objGetRemote.Dispose()
+                Try
+                    GetData_Form_SH3 = objGetRemote.GetData_Form_SH3(DateFrom, DateTO, compId)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -82,6 +89,7 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(5613))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -92,8 +100,11 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                DeleteRec = objGetRemote.Form_SH3_DALC_DeleteRec(id, CompID, webexception)
-                objGetRemote.Dispose()
+                Try
+                    DeleteRec = objGetRemote.Form_SH3_DALC_DeleteRec(id, CompID, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -107,6 +118,7 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -118,8 +130,11 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                RecordExist = objGetRemote.Form_SH3_DALC_Exist(CompId)
-                objGetRemote.Dispose()
+                Try
+                    RecordExist = objGetRemote.Form_SH3_DALC_Exist(CompId)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -133,6 +148,7 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(2126))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -143,8 +159,11 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
         Do
             Try
                 objGetRemote = New W23ACDALC.GetRemotClassObject
-                DeleteRecEx = objGetRemote.Form_SH3_DALC_DeleteRecEX(AlistId, CompID, webexception)
-                objGetRemote.Dispose()
+                Try
+                    DeleteRecEx = objGetRemote.Form_SH3_DALC_DeleteRecEX(AlistId, CompID, webexception)
+                Finally
+                    objGetRemote.Dispose()
+                End Try
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -158,6 +177,7 @@ Public Class Form_SH3_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                result = Windows.Forms.DialogResult.None
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
