@@ -39,9 +39,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
             Try
                 ' Each attempt uses a newly built remote object instead of the one whose call
                 ' failed.
+                objGetRemote = Nothing
                 objGetRemote = New W23ACDALC.GetRemotClassObject
                 Insert = objGetRemote.Insert_Form_SH6(arn_From_SH6, CompId, webexception)
-                objGetRemote.Dispose()
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 ' Retry from the first dialog loops again, and any answer other than Abort ends
@@ -58,6 +58,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, Nothing)
+                Exit Do
+            Finally
+                If objGetRemote IsNot Nothing Then objGetRemote.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -67,9 +70,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
         GetData_Form_SH6 = New DataSet
         Do
             Try
+                objGetRemote = Nothing
                 objGetRemote = New W23ACDALC.GetRemotClassObject
                 GetData_Form_SH6 = objGetRemote.GetData_Form_SH6(DateFrom, DateTO, compId)
-                objGetRemote.Dispose()
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -83,6 +86,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(5613))
+                Exit Do
+            Finally
+                If objGetRemote IsNot Nothing Then objGetRemote.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -92,9 +98,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
     Public Function DeleteRec(ByVal id As Integer, ByVal CompID As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
             Try
+                objGetRemote = Nothing
                 objGetRemote = New W23ACDALC.GetRemotClassObject
                 DeleteRec = objGetRemote.Form_SH6_DALC_DeleteRec(id, CompID, webexception)
-                objGetRemote.Dispose()
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -108,6 +114,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                Exit Do
+            Finally
+                If objGetRemote IsNot Nothing Then objGetRemote.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -118,9 +127,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
     Public Function RecordExist(ByVal CompId As Integer) As Integer
         Do
             Try
+                objGetRemote = Nothing
                 objGetRemote = New W23ACDALC.GetRemotClassObject
                 RecordExist = objGetRemote.Form_SH6_DALC_Exist(CompId)
-                objGetRemote.Dispose()
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -134,6 +143,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(2126))
+                Exit Do
+            Finally
+                If objGetRemote IsNot Nothing Then objGetRemote.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -143,9 +155,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
     Public Function DeleteRecEx(ByVal AlistId As ArrayList, ByVal CompID As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
             Try
+                objGetRemote = Nothing
                 objGetRemote = New W23ACDALC.GetRemotClassObject
                 DeleteRecEx = objGetRemote.Form_SH6_DALC_DeleteRecEX(AlistId, CompID, webexception)
-                objGetRemote.Dispose()
                 Exit Do
             Catch exp As System.Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -159,6 +171,9 @@ Public Class Form_SH6_BLL : Inherits bll_UtilFunction
                 End If
             Catch exc As Exception
                 ShowMessageError(exc, A.ResStr(52))
+                Exit Do
+            Finally
+                If objGetRemote IsNot Nothing Then objGetRemote.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
