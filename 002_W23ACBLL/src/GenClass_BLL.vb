@@ -27,11 +27,11 @@ Partial Public Class GenClass_BLL
         Return result
     End Function
     ''' <summary>
-    ''' Deletes config.xml directly under path, not the one in the "conig" subfolder that the other
+    ''' Deletes config.xml in the "conig" subfolder of path, the file that the other
     ''' methods read. Any error from the delete is swallowed.
     ''' </summary>
     Public Sub DeleteConfiguration(ByVal path As String)
-        path += "\config.xml"
+        path += "\conig\config.xml"
         If IO.File.Exists(path) Then
             Try
                 IO.File.Delete(path)
@@ -63,6 +63,9 @@ Partial Public Class GenClass_BLL
 
                 CommString(0) = "tcp://"
                 CommString(1) = GetSeverName(path)
+                If String.IsNullOrEmpty(CommString(1)) Then
+                    Return False
+                End If
                 CommString(2) = ":"
                 CommString(3) = CStr(valPort)
                 CommString(4) = "/RemoteComponent"
@@ -89,12 +92,13 @@ Partial Public Class GenClass_BLL
             Catch ex As Exception
                 Dim rs As DialogResult
                 rs = ShowMessageError(ex, "22")
+                _Result = Windows.Forms.DialogResult.None
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
     ''' <summary>
     ''' Loads the configuration and reads the first HostName, UserName and Password elements, then
-    ''' returns the Password text, which ActivateServer puts in the server part of the URL. Any
+    ''' returns the HostName text, which ActivateServer puts in the server part of the URL. Any
     ''' error, such as a missing file or element, is swallowed, and the function returns Nothing.
     ''' </summary>
     Public Function GetSeverName(ByVal path As String) As String
@@ -115,7 +119,7 @@ Partial Public Class GenClass_BLL
             valHostName = elemlist(0).InnerText
             valUserName = elemlist1(0).InnerText
             valPassword = elemlist2(0).InnerText
-            Return valPassword
+            Return valHostName
         Catch ex As Exception
 
         End Try
