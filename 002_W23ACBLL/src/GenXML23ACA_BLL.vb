@@ -49,7 +49,6 @@ Public Class GenXML23ACA_BLL
                 ' A new proxy is created on every pass, so each retry starts from a new
                 ' GetRemotClassObject.
                 Insert = objrc.GenXML23ACA__Insert(Temp_GenXML23ACA, webexception, Compid)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' On a lost connection, Retry repeats the call. Cancel leads to the exit prompt:
@@ -68,6 +67,10 @@ Public Class GenXML23ACA_BLL
                 ' Any other error shows the cnsInsert message with no retry prompt, and the result
                 ' stays False because the remote call never returned.
                 ShowMessageError(ex, cnsInsert)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
@@ -78,11 +81,11 @@ Public Class GenXML23ACA_BLL
         GetData = New DataSet
 
         Do
+            Dim objRC As GetRemotClassObject = Nothing
             Try
-                Dim objRC As New GetRemotClassObject
+                objRC = New GetRemotClassObject
 
                 GetData = objRC.GenXML23ACA_GetData(FYear, Compid)
-                objRC.Dispose()
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -97,6 +100,9 @@ Public Class GenXML23ACA_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsdatafetch)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objRC IsNot Nothing Then objRC.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -110,7 +116,6 @@ Public Class GenXML23ACA_BLL
             Try
                 objrc = New GetRemotClassObject
                 deleteGetData = objrc.GenXML23ACA_deleteGetData(FYear, Compid)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -124,6 +129,10 @@ Public Class GenXML23ACA_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDelete)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -137,7 +146,6 @@ Public Class GenXML23ACA_BLL
             Try
                 objrc = New GetRemotClassObject
                 DeleteProductRecord = objrc.GenXML23ACA_DeleteRec(id, CompID)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -151,7 +159,11 @@ Public Class GenXML23ACA_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDelete)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
