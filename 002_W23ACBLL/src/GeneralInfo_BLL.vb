@@ -55,7 +55,7 @@ Partial Public Class GeneralInfo_BLL
     Public data_Holiday As New Tbl_Holiday_Entity
 
     ''' <summary>
-    ''' Each pass creates a fresh remote proxy, calls the server and disposes the proxy on success.
+    ''' Each pass creates a fresh remote proxy, calls the server and disposes the proxy after the attempt.
     ''' A SocketException shows the connection prompt: Yes then No sets Retry and repeats the call,
     ''' and Yes then any other answer exits the application. Other exceptions show code "120".
     ''' Returns the server's DataSet, or the empty DataSet created here if no call succeeded.
@@ -63,10 +63,10 @@ Partial Public Class GeneralInfo_BLL
     Public Function GetSigninSRN(ByVal Fyear As Integer, ByVal Compid As Integer) As DataSet
         Dim _ds As New DataSet
         Do
+            Dim _RamoteObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RamoteObj As New W23ACDALC.GetRemotClassObject
+                _RamoteObj = New W23ACDALC.GetRemotClassObject
                 _ds = _RamoteObj.GenralInfo_DALC_GetSigningSRN(Fyear, Compid)
-                _RamoteObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -80,7 +80,9 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "120")
+                _Result = ShowMessageError(ex, "120")
+            Finally
+                If _RamoteObj IsNot Nothing Then _RamoteObj.Dispose()
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
         Return _ds
@@ -150,7 +152,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 Insert = _Remot_DALC.GeneralInfo_Insert(_alistGeneralInfo, _alistSignigDate, _alssudSRN, _alistaudreport, CompId, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -164,9 +165,12 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Errors from the server call are shown with an empty code, and the loop condition
+                ' Errors from the server call are shown with an empty code, and the dialog's answer
                 ' then decides whether to try again.
-                ShowMessageError(ex, "")
+                _Result = ShowMessageError(ex, "")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -178,7 +182,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 InsertFromAudComent = _Remot_DALC.GeneralInfo_InsertFromAudComent(_alistGeneralInfo, CompId, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -192,7 +195,10 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "")
+                _Result = ShowMessageError(ex, "")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -203,10 +209,10 @@ Partial Public Class GeneralInfo_BLL
     Public Function GetData(ByVal FYear As Integer, ByVal Compid As Integer, ByVal _frmtype As String) As DataSet
         Dim _ds As New DataSet
         Do
+            Dim _RamoteObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RamoteObj As New W23ACDALC.GetRemotClassObject
+                _RamoteObj = New W23ACDALC.GetRemotClassObject
                 _ds = _RamoteObj.GenralInfo_DALC_GetData(FYear, Compid, _frmtype)
-                _RamoteObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -221,6 +227,9 @@ Partial Public Class GeneralInfo_BLL
                 End If
             Catch ex As Exception
                 Dim rs As DialogResult = ShowMessageError(ex, "37")
+                _Result = rs
+            Finally
+                If _RamoteObj IsNot Nothing Then _RamoteObj.Dispose()
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
         Return _ds
@@ -231,10 +240,10 @@ Partial Public Class GeneralInfo_BLL
     Public Function GetDataFyear(ByVal element As String, ByVal Compid As Integer) As DataSet
         Dim _ds As New DataSet
         Do
+            Dim _RamoteObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RamoteObj As New W23ACDALC.GetRemotClassObject
+                _RamoteObj = New W23ACDALC.GetRemotClassObject
                 _ds = _RamoteObj.GenralInfo_DALC_GetDataFyear(element, Compid)
-                _RamoteObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -248,7 +257,9 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "700")
+                _Result = ShowMessageError(ex, "700")
+            Finally
+                If _RamoteObj IsNot Nothing Then _RamoteObj.Dispose()
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
         Return _ds
@@ -261,10 +272,10 @@ Partial Public Class GeneralInfo_BLL
     Public Sub GetDataFyearDate(ByRef SDate As Long, ByRef EndDate As Long, ByVal Compid As Integer, ByVal Fyear As Integer)
         Dim _ds As New DataSet
         Do
+            Dim _RamoteObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RamoteObj As New W23ACDALC.GetRemotClassObject
+                _RamoteObj = New W23ACDALC.GetRemotClassObject
                 _RamoteObj.GenralInfo_DALC_GetDataFyearDate(SDate, EndDate, Compid, Fyear)
-                _RamoteObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -278,9 +289,11 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Unlike most methods here, the error dialog's answer is stored in _Result, so a
-                ' Retry answer repeats the remote call and any other answer ends the loop.
+                ' The error dialog's answer is stored in _Result, so a Retry answer repeats the
+                ' remote call and any other answer ends the loop.
                 _Result = ShowMessageError(ex, "125")
+            Finally
+                If _RamoteObj IsNot Nothing Then _RamoteObj.Dispose()
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Sub
@@ -291,10 +304,10 @@ Partial Public Class GeneralInfo_BLL
     Public Function GetDataMGT(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         Dim _ds As New DataSet
         Do
+            Dim _RamoteObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim _RamoteObj As New W23ACDALC.GetRemotClassObject
+                _RamoteObj = New W23ACDALC.GetRemotClassObject
                 _ds = _RamoteObj.GenralInfo_DALC_GetDataMGT(FYear, Compid)
-                _RamoteObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -308,7 +321,9 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "58")
+                _Result = ShowMessageError(ex, "58")
+            Finally
+                If _RamoteObj IsNot Nothing Then _RamoteObj.Dispose()
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
         Return _ds
@@ -322,7 +337,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 InsertMGT = _Remot_DALC.GeneralInfo_InsertMGT(_alistGeneralInfo, _alistMemberMetting, _alistpanality, _alistCommistmentoff, _alständStock, _alistbusiness, _alistHoliday, CompId, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -339,6 +353,9 @@ Partial Public Class GeneralInfo_BLL
                 ' The error dialog's answer drives the loop here, as in GetDataFyearDate. A Retry
                 ' answer resends every queued list.
                 _Result = ShowMessageError(ex, "79")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -351,7 +368,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 deleteGetData = _Remot_DALC.GenralInfo_DALC_deleteGetData(FYear, CompId, _frmtype)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -366,6 +382,10 @@ Partial Public Class GeneralInfo_BLL
                 End If
             Catch ex As Exception
                 Dim rs As DialogResult = ShowMessageError(ex, "3677")
+                _Result = rs
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -378,7 +398,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 DeleteMember = _Remot_DALC.Form_Ex_DALC_DeleteMember(alistId, CompID, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -392,20 +411,22 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "98")
+                _Result = ShowMessageError(ex, "98")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
     ''' <summary>
-    ''' Same forwarding as DeleteMember, with a different server operation. Here the error dialog's
-    ''' answer is stored in _Result, so it can trigger a retry.
+    ''' Same forwarding as DeleteMember, with a different server operation. As there, the error
+    ''' dialog's answer is stored in _Result, so it can trigger a retry.
     ''' </summary>
     Public Function DeleteMembersub(ByVal alistId As ArrayList, ByVal CompID As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
         Do
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 DeleteMembersub = _Remot_DALC.Form_Ex_DALC_DeleteMembersub(alistId, CompID, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -420,6 +441,9 @@ Partial Public Class GeneralInfo_BLL
                 End If
             Catch ex As Exception
                 _Result = ShowMessageError(ex, "123")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -432,7 +456,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 DeleteDetailCom = _Remot_DALC.Form_Ex_DALC_DeleteDetailCom(alistId, CompID, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -446,7 +469,10 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "154")
+                _Result = ShowMessageError(ex, "154")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
@@ -459,7 +485,6 @@ Partial Public Class GeneralInfo_BLL
             Try
                 _Remot_DALC = New W23ACDALC.GetRemotClassObject
                 DeletePanality = _Remot_DALC.Form_Ex_DALC_DeletePanality(alistId, CompID, webexception)
-                _Remot_DALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 _Result = ShowMessageSrvConn()
@@ -473,7 +498,10 @@ Partial Public Class GeneralInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, "185")
+                _Result = ShowMessageError(ex, "185")
+            Finally
+                If _Remot_DALC IsNot Nothing Then _Remot_DALC.Dispose()
+                _Remot_DALC = Nothing
             End Try
         Loop While _Result = Windows.Forms.DialogResult.Retry
     End Function
