@@ -43,12 +43,14 @@ Public Class GroupMaster_BLL
 
         Do
             Try
+                objrc = Nothing
                 objrc = New GetRemotClassObject
                 ' If the call throws before this assignment, the result stays False, so a failed
                 ' check reads the same as "name not found".
                 GroupMaster_CheckGroupNameExist = objrc.GroupMaster_CheckGroupNameExist(Desig)
 
                 objrc.Dispose()
+                objrc = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -68,6 +70,9 @@ Public Class GroupMaster_BLL
                 ' Errors other than socket failures are shown once with the cnsExistsCheck label,
                 ' and no retry prompt follows.
                 ShowMessageError(ex, cnsExistsCheck)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
@@ -80,9 +85,11 @@ Public Class GroupMaster_BLL
 
         Do
             Try
+                objrc = Nothing
                 objrc = New GetRemotClassObject
                 Insert_GMaster = objrc.GroupMaster_Insert(Temp_GroupMaster, webexception)
                 objrc.Dispose()
+                objrc = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -99,6 +106,9 @@ Public Class GroupMaster_BLL
                 ' Insert failures are reported with the cnsDatafetchSP label, the same label the
                 ' read and update methods here use.
                 ShowMessageError(ex, cnsDatafetchSP)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
@@ -111,13 +121,15 @@ Public Class GroupMaster_BLL
         GroupMaster_GetData = New DataSet
 
         Do
+            ' VB names are case-insensitive, so this local objRC hides the objrc field, and
+            ' the read leaves the field untouched.
+            Dim objRC As GetRemotClassObject = Nothing
             Try
-                ' VB names are case-insensitive, so this local objRC hides the objrc field, and
-                ' the read leaves the field untouched.
-                Dim objRC As New GetRemotClassObject
+                objRC = New GetRemotClassObject
 
                 GroupMaster_GetData = objRC.GroupMaster_GetData()
                 objRC.Dispose()
+                objRC = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -132,7 +144,10 @@ Public Class GroupMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDatafetchSP)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If objRC IsNot Nothing Then objRC.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -144,11 +159,13 @@ Public Class GroupMaster_BLL
         GroupMaster_GetData = New DataSet
 
         Do
+            Dim objRC As GetRemotClassObject = Nothing
             Try
-                Dim objRC As New GetRemotClassObject
+                objRC = New GetRemotClassObject
 
                 GroupMaster_GetData = objRC.GroupMaster_GetData(id)
                 objRC.Dispose()
+                objRC = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -163,7 +180,10 @@ Public Class GroupMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDatafetchSP)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If objRC IsNot Nothing Then objRC.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -175,9 +195,11 @@ Public Class GroupMaster_BLL
 
         Do
             Try
+                objrc = Nothing
                 objrc = New GetRemotClassObject
                 GroupMaster_Update = objrc.GroupMaster_Update(Temp_GroupMaster, webexception)
                 objrc.Dispose()
+                objrc = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -192,6 +214,9 @@ Public Class GroupMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDatafetchSP)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
@@ -204,9 +229,11 @@ Public Class GroupMaster_BLL
 
         Do
             Try
+                objrc = Nothing
                 objrc = New GetRemotClassObject
                 GroupMaster_IsExist = objrc.GroupMaster_IsExist(PGpName, webex)
                 objrc.Dispose()
+                objrc = Nothing
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -223,7 +250,10 @@ Public Class GroupMaster_BLL
                 ' Any other failure shows the cnsExistsCheck message once, and the result stays
                 ' False.
                 ShowMessageError(ex, cnsExistsCheck)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
