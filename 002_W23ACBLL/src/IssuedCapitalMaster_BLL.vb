@@ -49,7 +49,6 @@ Public Class IssuedCapitalMaster_BLL
                 ' All of mylist is sent together with compId. webex is ByRef so the service can
                 ' return an error object.
                 Insert = objrc.IssuedCapitalMaster_DALC_Insert(mylist, webex, compId)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' On a lost connection, Retry repeats the call. Cancel followed by OK at the exit
@@ -66,6 +65,10 @@ Public Class IssuedCapitalMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsInsert)
+                Exit Do
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -79,7 +82,6 @@ Public Class IssuedCapitalMaster_BLL
             Try
                 objrc = New GetRemotClassObject
                 GetDatalist = objrc.IssuedCapitalMaster_DALC_GetDataList(compId, webex)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -93,6 +95,10 @@ Public Class IssuedCapitalMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsGetDatalist)
+                Exit Do
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
@@ -106,7 +112,6 @@ Public Class IssuedCapitalMaster_BLL
             Try
                 objrc = New GetRemotClassObject
                 IsExist_InIssuedCapitalMaster = objrc.IssuedCapitalMaster_DALC_IsExist_InIssuedCapitalMaster(AuthCapMasId, compId, webex)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -122,6 +127,10 @@ Public Class IssuedCapitalMaster_BLL
                 ' Errors other than socket failures show the dbExist message once, without a retry
                 ' prompt.
                 ShowMessageError(ex, dbExist)
+                Exit Do
+            Finally
+                If objrc IsNot Nothing Then objrc.Dispose()
+                objrc = Nothing
             End Try
         Loop While defRes = MsgBoxResult.Retry
 
