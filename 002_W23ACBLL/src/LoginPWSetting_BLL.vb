@@ -35,7 +35,6 @@ Public Class LoginPWSetting_BLL
             Try
                 objrc = New GetRemotClassObject
                 Insert = objrc.LoginPWSetting_Insert(Temp_LoginPWSetting, webexception)
-                objrc.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' Retry runs the insert again with a new proxy. Cancel followed by OK at the exit
@@ -52,6 +51,12 @@ Public Class LoginPWSetting_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsInsert)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objrc IsNot Nothing Then
+                    objrc.Dispose()
+                    objrc = Nothing
+                End If
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -60,10 +65,10 @@ Public Class LoginPWSetting_BLL
         ' An empty DataSet is the fallback, so a failed read returns an empty set, not Nothing.
         LoginPWSetting_GetData = New DataSet
         Do
+            Dim objRC As GetRemotClassObject = Nothing
             Try
-                Dim objRC As New GetRemotClassObject
+                objRC = New GetRemotClassObject
                 LoginPWSetting_GetData = objRC.LoginPWSetting_DALC_GetData()
-                objRC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -77,7 +82,10 @@ Public Class LoginPWSetting_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, cnsDatafetch)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If objRC IsNot Nothing Then objRC.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
@@ -89,10 +97,10 @@ Public Class LoginPWSetting_BLL
     Function IntCount_PWSetting() As Integer
         IntCount_PWSetting = 0
         Do
+            Dim objRC As GetRemotClassObject = Nothing
             Try
-                Dim objRC As New GetRemotClassObject
+                objRC = New GetRemotClassObject
                 IntCount_PWSetting = objRC.LoginPWSetting_IntCount_PWSetting()
-                objRC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 defRes = ShowMessageSrvConn()
@@ -108,6 +116,9 @@ Public Class LoginPWSetting_BLL
                 ' Other errors show the cnsdatafetch message once, and no retry is offered for
                 ' them.
                 ShowMessageError(ex, cnsdatafetch)
+                defRes = Global.System.Windows.Forms.DialogResult.Cancel
+            Finally
+                If objRC IsNot Nothing Then objRC.Dispose()
             End Try
         Loop While defRes = MsgBoxResult.Retry
     End Function
