@@ -49,7 +49,6 @@ Public Class MBP_3_BLL
             Try
                 obj = New GetRemotClassObject()
                 Insert = obj.insertMBP_3(CollectionMBP_3, CompId, webexception)
-                obj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' Connection lost: a Yes answer leads to the exit prompt, where Yes sets Cancel to
@@ -65,11 +64,15 @@ Public Class MBP_3_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Any other failure shows the message and leaves m_DialogResult as it was, so the
-                ' loop repeats only if the field already held Retry.
+                ' Any other failure shows the message and sets m_DialogResult to Cancel, so the
+                ' loop ends.
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
 
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -83,7 +86,7 @@ Public Class MBP_3_BLL
             Try
                 obj = New GetRemotClassObject()
                 ds = obj.GetData_MBP_3(DateFrom, DateTO, compId)
-                obj.Dispose()
+                Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
                 If m_DialogResult = Windows.Forms.DialogResult.Yes Then
@@ -97,6 +100,10 @@ Public Class MBP_3_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -110,7 +117,6 @@ Public Class MBP_3_BLL
             Try
                 obj = New GetRemotClassObject
                 RecordExit = obj.Form_MBP_3_DALC_Exit(CompId)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
@@ -125,6 +131,10 @@ Public Class MBP_3_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error in Bank Details load on the form" & Chr(13) _
                        & "Please contact your system administrator.")
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -137,7 +147,6 @@ Public Class MBP_3_BLL
             Try
                 obj = New GetRemotClassObject
                 DeleteRec = obj.Form_MBP_3_DALC_DeleteRec(id, CompID, webexception)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
@@ -152,6 +161,10 @@ Public Class MBP_3_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error could not delete this record " & Chr(13) _
                                       & "Please contact your system administrator.")
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -165,7 +178,6 @@ Public Class MBP_3_BLL
             Try
                 obj = New GetRemotClassObject
                 DeleteRecEx = obj.Form_MBP_3_DALC_DeleteRecEX(AlistId, CompID, webexception)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
@@ -180,6 +192,10 @@ Public Class MBP_3_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error could not delete this record " & Chr(13) _
                                        & "Please contact your system administrator.")
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
