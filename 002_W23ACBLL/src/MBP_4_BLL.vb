@@ -59,7 +59,6 @@ Public Class MBP_4_BLL
             Try
                 obj = New GetRemotClassObject()
                 Insert = obj.insertMBP_4(CollectionMBP_4, CollectionMBP_42, CompId, webexception)
-                obj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 ' A Yes answer opens the exit prompt: Yes there sets Cancel and ends the loop with
@@ -75,11 +74,14 @@ Public Class MBP_4_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Other failures keep m_DialogResult unchanged, so only an earlier Retry makes the
-                ' loop run again.
+                ' Other failures set m_DialogResult to Cancel, so the loop does not run again.
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
 
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -89,7 +91,6 @@ Public Class MBP_4_BLL
             Try
                 obj = New GetRemotClassObject
                 RecordExit = obj.Form_MBP_4_DALC_Exit(CompId)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
@@ -102,8 +103,12 @@ Public Class MBP_4_BLL
                     End If
                 End If
             Catch ex As Exception
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error in Bank Details load on the form" & Chr(13) _
                        & "Please contact your system administrator.")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -116,7 +121,6 @@ Public Class MBP_4_BLL
             Try
                 obj = New GetRemotClassObject
                 DeleteRec = obj.Form_MBP_4_DALC_DeleteRec(id, CompID, webexception)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
@@ -129,8 +133,12 @@ Public Class MBP_4_BLL
                     End If
                 End If
             Catch ex As Exception
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error could not delete this record " & Chr(13) _
                                       & "Please contact your system administrator.")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -151,7 +159,7 @@ Public Class MBP_4_BLL
             Try
                 obj = New GetRemotClassObject()
                 ds = obj.GetData_MBP_4(DateFrom, DateTO, compId)
-                obj.Dispose()
+                Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 m_DialogResult = ShowMessageSrvConn()
                 If m_DialogResult = Windows.Forms.DialogResult.Yes Then
@@ -163,8 +171,12 @@ Public Class MBP_4_BLL
                     End If
                 End If
             Catch ex As Exception
+                m_DialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While m_DialogResult = Windows.Forms.DialogResult.Retry
         Return ds
