@@ -18,15 +18,14 @@ Public Class MGT7
 
 #Region "PRIVATE USE ONLY"
     ''' <summary>
-    ''' Last prompt answer, shared by every retry loop in this class; each Loop While tests it,
-    ''' so an answer left by an earlier method can decide whether a later failure repeats the
-    ''' call.
+    ''' Last prompt answer, shared by every retry loop in this class; each Loop While tests it
+    ''' after a socket failure has set it.
     ''' </summary>
     Private msgResult As DialogResult
     Private errorLog As BrasatiaException.BrasatiaException
     ''' <summary>
-    ''' Replaced by a new GetRemotClassObject on every attempt and disposed after a call that
-    ''' did not throw.
+    ''' Replaced by a new GetRemotClassObject on every attempt and disposed after every attempt,
+    ''' whether or not the call threw.
     ''' </summary>
     Private remoteObj As GetRemotClassObject
     ''' <summary>
@@ -150,7 +149,6 @@ Public Class MGT7
             Try
                 remoteObj = New GetRemotClassObject
                 Insert = remoteObj.FormMGT7_DALC_Insert(entityList, webex, compId)
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -166,7 +164,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_Err_SaveData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -184,6 +185,9 @@ Public Class MGT7
             mgt7List = remoteObj.FormMGT7_DALC_GetRecord(compId, webex, fiiDtlList)
         Catch ex As Exception
             webex.Message = ex.Message
+        Finally
+            If remoteObj IsNot Nothing Then remoteObj.Dispose()
+            remoteObj = Nothing
         End Try
         Return mgt7List
     End Function
@@ -196,7 +200,6 @@ Public Class MGT7
             Try
                 remoteObj = New GetRemotClassObject
                 GetDataFormMGT17 = remoteObj.FormMGT7_DALCGetDataFormMGT17(FYear, webex, CompId)
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -210,7 +213,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Call ShowMessageError(ex, appMsg(msg_err_GetData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -228,7 +234,6 @@ Public Class MGT7
                 remoteObj = New GetRemotClassObject
                 deleteGetDataFormMGT17 = remoteObj.FormMGT7_DALCdeletGetDataFormMGT17(FYear, webex, CompId)
                 isSuccess = True
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 isSuccess = False
                 msgResult = ShowMessageSrvConn()
@@ -243,7 +248,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_err_DeleteData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -258,7 +266,6 @@ Public Class MGT7
             Try
                 remoteObj = New GetRemotClassObject
                 GetDataInvestMGT17 = remoteObj.FormMGT7_DALCGetDataInvestMGT17(FYear, webex, CompId)
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -272,7 +279,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Call ShowMessageError(ex, appMsg(msg_err_GetData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -290,7 +300,6 @@ Public Class MGT7
             Try
                 remoteObj = New GetRemotClassObject
                 GetDataDebenture = remoteObj.FormAdd_DALC_getDebenture(CompId, FYear, _frmtype)
-                remoteObj.Dispose()
             Catch ex As Net.Sockets.SocketException
                 msgResult = ShowMessageSrvConn()
                 If msgResult = Windows.Forms.DialogResult.Cancel Then
@@ -304,7 +313,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_err_GetData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -322,7 +334,7 @@ Public Class MGT7
                 ' Val reads leading digits: a tag of "12" or "12abc" matches Id 12, and an
                 ' empty tag matches Id 0.
                 Dim MGT7 = From tblMGT7 In mgt7List Where tblMGT7.Id = Val(TagId) Select tblMGT7
-                For Each DataFormMGT7 In MGT7
+                For Each DataFormMGT7 As FormMGT7 In MGT7
                     Txt.Text = DataFormMGT7.DataInput
                     Txt.Tag = DataFormMGT7.Id
                     Exit For
@@ -344,7 +356,6 @@ Public Class MGT7
                 remoteObj = New GetRemotClassObject
                 DeleteFrom_Debenture = remoteObj.FormMGT7_DALC_DeleteFrom_Debenture(FYear, webex, CompId)
                 isSuccess = True
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 isSuccess = False
                 msgResult = ShowMessageSrvConn()
@@ -359,7 +370,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 ShowMessageError(ex, appMsg(msg_err_DeleteData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
@@ -379,7 +393,6 @@ Public Class MGT7
                 remoteObj = New GetRemotClassObject
                 Delete_DebentureById = remoteObj.FormMGT7_DALC_Delete_DebentureById(ks_IdList, FYear, webex, CompId)
                 isSuccess = True
-                remoteObj.Dispose()
             Catch ex As System.Net.Sockets.SocketException
                 isSuccess = False
                 msgResult = ShowMessageSrvConn()
@@ -394,7 +407,10 @@ Public Class MGT7
                 Continue Do
             Catch ex As Exception
                 Dim result As DialogResult = ShowMessageError(ex, appMsg(msg_err_DeleteData))
-                Continue Do
+                Exit Do
+            Finally
+                If remoteObj IsNot Nothing Then remoteObj.Dispose()
+                remoteObj = Nothing
             End Try
             Exit Do
         Loop While msgResult = Windows.Forms.DialogResult.Retry
