@@ -41,7 +41,6 @@ Public Class NewNotesTagging_BLL
             Try
                 obj = New GetRemotClassObject
                 Insert = obj.NewNotesTagging_DALC_Insert(Collection_NewNotesTagging, webexception, Compid)
-                obj.Dispose()
                 Exit Do
             Catch ex As SocketException
                 ' A Yes answer leads to the exit prompt, where Yes sets Cancel to stop the loop
@@ -58,6 +57,10 @@ Public Class NewNotesTagging_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
+                MDialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While MDialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -70,13 +73,13 @@ Public Class NewNotesTagging_BLL
 
         Do
 
+            ' This local proxy hides the obj field, so GetData leaves the field untouched.
+            Dim obj As GetRemotClassObject = Nothing
             Try
-                ' This local proxy hides the obj field, so GetData leaves the field untouched.
-                Dim obj As New GetRemotClassObject
+                obj = New GetRemotClassObject
 
                 ds = obj.NewNotesTagging_DALC_GetData(FrmType, Fyear, Compid)
 
-                obj.Dispose()
                 Exit Do
             Catch ex As SocketException
 
@@ -91,10 +94,12 @@ Public Class NewNotesTagging_BLL
                 End If
 
             Catch ex As Exception
-                ' Other failures show a message and keep MDialogResult, so an earlier Retry runs
-                ' the fetch again.
+                ' Other failures show a message and end the loop.
                 ShowMessageError(ex, "Error could not load the data" & Chr(13) _
                        & "Please contact your system administrator.")
+                MDialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop While MDialogResult = Windows.Forms.DialogResult.Retry
         ' Still the empty DataSet made above when no attempt succeeds.
@@ -111,7 +116,6 @@ Public Class NewNotesTagging_BLL
             Try
                 obj = New GetRemotClassObject
                 DeleteTag = obj.NewNotesTagging_DALC_DeleteTag(Id, Webexeption, CompId)
-                obj.Dispose()
                 Exit Do
             Catch ex As SocketException
                 MDialogResult = ShowMessageSrvConn()
@@ -126,6 +130,10 @@ Public Class NewNotesTagging_BLL
             Catch ex As Exception
                 ShowMessageError(ex, "Error could not delete this record " & Chr(13) _
                                       & "Please contact your system administrator.")
+                MDialogResult = Windows.Forms.DialogResult.Cancel
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
+                obj = Nothing
             End Try
         Loop While MDialogResult = Windows.Forms.DialogResult.Retry
     End Function
