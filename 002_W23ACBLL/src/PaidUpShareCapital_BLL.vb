@@ -48,9 +48,9 @@ Public Class PaidUpShareCapital_BLL
         Do
 
             Try
+                obj = Nothing
                 obj = New GetRemotClassObject
                 Insert = obj.PaidUpShareCapital_DALC_Insert(Collection_PaidupShareCapital, compId, webex)
-                obj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MDialogResult = ShowMessageSrvConn()
@@ -63,8 +63,14 @@ Public Class PaidUpShareCapital_BLL
                     End If
                 End If
             Catch ex As Exception
+                MDialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error in bussiness logic" & Chr(13) _
                        & "Please contact your system administrator.")
+            Finally
+                If obj IsNot Nothing Then
+                    obj.Dispose()
+                    obj = Nothing
+                End If
             End Try
         Loop While MDialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -77,9 +83,9 @@ Public Class PaidUpShareCapital_BLL
         Do
 
             Try
+                obj = Nothing
                 obj = New GetRemotClassObject
                 ds = obj.PaidUpShareCapital_DALC_GetDataList(compId, webex)
-                obj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 MDialogResult = ShowMessageSrvConn()
@@ -92,7 +98,13 @@ Public Class PaidUpShareCapital_BLL
                     End If
                 End If
             Catch ex As Exception
+                MDialogResult = Windows.Forms.DialogResult.Cancel
                 ShowMessageError(ex, "Error in Company Info load on the form" & Chr(13))
+            Finally
+                If obj IsNot Nothing Then
+                    obj.Dispose()
+                    obj = Nothing
+                End If
             End Try
         Loop While MDialogResult = Windows.Forms.DialogResult.Retry
         Return ds
