@@ -205,6 +205,18 @@ Namespace CompanyPeople
             Dim rows = Query("select Designation, DesignationCode from DesignationMas").Rows.Cast(Of DataRow)()
             Assert.Equal({"Director|1", "Managing Director|2"}, rows.Select(Function(r) r(0) & "|" & r(1)))
             Assert.Contains(Shown, Function(s) s.Contains("already exists"))
+            ' Opened from the list, a designation takes a new name; the name of another is refused.
+            For Each name As String In {"Whole-time Director", "Director"}
+                Dim list = Field(Of ListView)(frm, "lst_designation")
+                list.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "2").Selected = True
+                Invoke(frm, "DblclickonlistView")
+                Field(Of Control)(frm, "txt_Desiname").Text = name
+                Field(Of Button)(frm, "btn_add").PerformClick()
+                Application.DoEvents()
+            Next
+            rows = Query("select Designation, DesignationCode from DesignationMas").Rows.Cast(Of DataRow)()
+            Assert.Equal({"Director|1", "Whole-time Director|2"}, rows.Select(Function(r) r(0) & "|" & r(1)))
+            Assert.Equal(1, Shown.Where(Function(s) s.EndsWith("|Designation updated sucessfully")).Count())
         End Sub
 
         <Fact>
@@ -221,6 +233,14 @@ Namespace CompanyPeople
             Application.DoEvents()
             Assert.Contains(Shown, Function(s) s.EndsWith("|Record saved successfully."))
             Assert.Equal("Rao|A12345", String.Join("|", Query("select DisplayName, Membrshp_Num from [20D_CertificateMaster]").Rows(0).ItemArray))
+            ' A second accountant under a display name already saved is refused, and the screen says why.
+            Field(Of Control)(frm, "txt_formName").Text = "Rao Associates"
+            Field(Of Control)(frm, "txt_DisplayName").Text = "Rao"
+            Field(Of Control)(frm, "txt_Membrship").Text = "A99999"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Application.DoEvents()
+            Assert.EndsWith("|DuplicateEntryMsg", Shown.Last())
+            Assert.Equal(1, Query("select DisplayName from [20D_CertificateMaster]").Rows.Count)
             Dim item = Field(Of ListView)(frm, "lst_details").Items.Cast(Of ListViewItem)().Single()
             Assert.Equal("A12345", item.SubItems(2).Text)
             ' Opened from the list, the record shows its type and grade again and is saved as an update.
