@@ -19,7 +19,6 @@ Public Class bll_RemoteFunction : Inherits bll_UtilFunction
             Try
                 _objRemote = New GetRemotClassObject
                 Dim ret As T = work(_objRemote)
-                _objRemote.Dispose()
                 Return ret
             Catch errSC As System.Net.Sockets.SocketException
                 _DlgResult = ShowMessageSrvConn()
@@ -33,6 +32,9 @@ Public Class bll_RemoteFunction : Inherits bll_UtilFunction
                 End If
             Catch ex As Exception
                 _DlgResult = ShowMessageError(ex, caption)
+            Finally
+                If _objRemote IsNot Nothing Then _objRemote.Dispose()
+                _objRemote = Nothing
             End Try
         Loop While _DlgResult = DialogResult.Retry
         Return Nothing
