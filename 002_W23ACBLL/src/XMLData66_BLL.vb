@@ -13,7 +13,7 @@ Public Class XMLData66_BLL
     ''' <summary>
     ''' Holds the answer of the most recent dialog and is the only value the loop condition
     ''' reads. As a field it is shared by every method on the instance, and the catch for other
-    ''' exceptions leaves it as it was.
+    ''' exceptions sets it to None.
     ''' </summary>
     Private _ms As Windows.Forms.DialogResult
     Private _dalc As W23ACDALC.GetRemotClassObject
@@ -23,16 +23,16 @@ Public Class XMLData66_BLL
         ' returns an empty DataSet instead of Nothing.
         GetData = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData = dalc.XMLData66_DALC_GetData(Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                ' Only a Retry answer leads on to the exit prompt; any other answer stays in
-                ' _ms and ends the loop, because it is not Retry.
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                ' A Retry answer stays in _ms and runs the loop again; any other answer leads
+                ' on to the exit prompt.
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         ' Yes is turned into Abort so the loop condition fails and the empty
@@ -44,6 +44,9 @@ Public Class XMLData66_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "007")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -51,16 +54,16 @@ Public Class XMLData66_BLL
     Public Function GetData(ByVal FYear As Integer, ByVal Compid As Integer, ByVal _frmtype As String) As DataSet
         GetData = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 ' _frmtype is forwarded unchanged; this overload differs from the one above
                 ' only in the arguments it passes to the remote method.
                 GetData = dalc.XMLData66_DALC_GetData(FYear, Compid, _frmtype)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -70,6 +73,9 @@ Public Class XMLData66_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "007")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -77,14 +83,14 @@ Public Class XMLData66_BLL
     Public Function GetData_Form66_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form66_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Form66_Gen = dalc.XML_DALC_GetData_Form66_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -96,6 +102,9 @@ Public Class XMLData66_BLL
                 ' "7B6" is also reported by GetData_Form23ACA_Gen in XMLdata_BLL, so the code
                 ' alone does not tell which of the two failed.
                 ShowMessageError(ex, "7B6")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
