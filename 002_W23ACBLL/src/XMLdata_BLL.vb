@@ -24,22 +24,22 @@ Partial Public Class XMLdata_BLL
         ' empty DataSet and must check its tables rather than test for Nothing.
         GetData = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
                 ' A new remote object is created on every pass, so a repeated attempt never
                 ' reuses the one from an earlier failed pass.
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData = dalc.XML_DALC_GetData(Compid)
-                ' Dispose runs only after the call has returned; Exit Do then leaves the loop
-                ' without evaluating the Retry condition.
-                dalc.Dispose()
+                ' Exit Do leaves the loop without evaluating the Retry condition; Finally
+                ' disposes the remote object.
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                ' Worked path: ShowMessageSrvConn answers Retry, ShowMessageExit answers Yes,
+                ' Worked path: ShowMessageSrvConn answers Abort, ShowMessageExit answers Yes,
                 ' _ms becomes Abort, the condition Abort = Retry is false, and GetData returns
-                ' the empty DataSet. Any answer other than Retry from the first dialog is
-                ' stored as is and also ends the loop.
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                ' the empty DataSet. A Retry answer from the first dialog is stored as is and
+                ' runs the loop again.
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -51,9 +51,12 @@ Partial Public Class XMLdata_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Non-socket errors do not touch _ms, so the loop ends unless _ms still holds
+                ' Non-socket errors set _ms to None, so the loop ends even when _ms held
                 ' Retry from an earlier dialog on this instance.
                 ShowMessageError(ex, "007")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -66,14 +69,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetDatarepot(ByVal Compid As Integer) As DataSet
         GetDatarepot = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetDatarepot = dalc.XML_DALC_GetDataReport(Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -83,6 +86,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "007")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -94,14 +100,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetDataauditor(ByVal Compid As Integer) As DataSet
         GetDataauditor = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetDataauditor = dalc.XML_DALC_GetDataauditor(Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -111,6 +117,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "007")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -122,14 +131,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_Form23AC_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form23AC_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Form23AC_Gen = dalc.XML_DALC_GetData_Form23AC_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -139,6 +148,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "ACA")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -149,14 +161,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_Form23ACA_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form23ACA_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Form23ACA_Gen = dalc.XML_DALC_GetData_Form23ACA_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -166,6 +178,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "7B6")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -177,14 +192,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_FormAOC4_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_FormAOC4_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_FormAOC4_Gen = dalc.XML_DALC_GetData_FormAOC4_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -194,6 +209,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "7F8")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -204,14 +222,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_FormMGT7_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_FormMGT7_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_FormMGT7_Gen = dalc.XML_DALC_GetData_FormMGT7_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -221,6 +239,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "7F8")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -233,14 +254,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_Formorgnation() As DataSet
         GetData_Formorgnation = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Formorgnation = dalc.XML_DALC_Formorgnigation()
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -250,6 +271,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "E94")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -261,14 +285,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_Validation(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Validation = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Validation = dalc.XML_DALC_GetData_Validation(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -278,6 +302,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "EFF")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -288,14 +315,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_Form20B_Gen(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetData_Form20B_Gen = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_Form20B_Gen = dalc.XML_DALC_GetData_Form20B_Gen(FYear, Compid)
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -305,6 +332,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "0c")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
@@ -317,14 +347,14 @@ Partial Public Class XMLdata_BLL
     Public Function GetData_FormMGT() As DataSet
         GetData_FormMGT = New DataSet
         Do
+            Dim dalc As GetRemotClassObject = Nothing
             Try
-                Dim dalc As New GetRemotClassObject
+                dalc = New GetRemotClassObject
                 GetData_FormMGT = dalc.GetData_XmlStructure_FormMGT7()
-                dalc.Dispose()
                 Exit Do
             Catch soex As SocketException
                 _ms = ShowMessageSrvConn()
-                If _ms = Windows.Forms.DialogResult.Retry Then
+                If _ms <> Windows.Forms.DialogResult.Retry Then
                     _ms = ShowMessageExit()
                     If _ms = Windows.Forms.DialogResult.Yes Then
                         _ms = Windows.Forms.DialogResult.Abort
@@ -334,6 +364,9 @@ Partial Public Class XMLdata_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "0c")
+                _ms = Windows.Forms.DialogResult.None
+            Finally
+                If dalc IsNot Nothing Then dalc.Dispose()
             End Try
         Loop While _ms = Windows.Forms.DialogResult.Retry
     End Function
