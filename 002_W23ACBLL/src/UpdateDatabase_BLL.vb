@@ -25,11 +25,10 @@ Public Class UpdateDatabase_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 UpdateDatabase = obj_DALC.UpdateDatabase_DALC_UpdateDatabase()
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -38,9 +37,12 @@ Public Class UpdateDatabase_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' This answer is not stored, so whether the loop repeats depends on the value
-                ' msgresult already holds.
+                ' This answer is not stored; msgresult is set to None so the loop ends.
                 ShowMessageError(ex, 1014)
+                msgresult = DialogResult.None
+            Finally
+                If obj_DALC IsNot Nothing Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
 
         Loop While msgresult = Windows.Forms.DialogResult.Retry
@@ -54,11 +56,10 @@ Public Class UpdateDatabase_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 RepairDatabase = obj_DALC.UpdateDatabase_DALC_RepairDatabaseOrg()
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -68,6 +69,10 @@ Public Class UpdateDatabase_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 9897)
+                msgresult = DialogResult.None
+            Finally
+                If obj_DALC IsNot Nothing Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -80,11 +85,10 @@ Public Class UpdateDatabase_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 UpdateDatabaseWordDoc = obj_DALC.UpdateDatabaseword_DALC_UpdateDatabase()
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -94,6 +98,10 @@ Public Class UpdateDatabase_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 9926)
+                msgresult = DialogResult.None
+            Finally
+                If obj_DALC IsNot Nothing Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
