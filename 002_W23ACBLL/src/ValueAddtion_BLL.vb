@@ -47,7 +47,7 @@ Public Class ValueAddtion_BLL
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -67,16 +67,16 @@ Public Class ValueAddtion_BLL
         ' succeeds.
         GetData = New DataSet
         Do
+            Dim objRemote As GetRemotClassObject = Nothing
             Try
                 ' A local object is made on each pass, so a retry always uses a new remote
                 ' connection.
-                Dim objRemote As New GetRemotClassObject
+                objRemote = New GetRemotClassObject
                 GetData = objRemote.ValueAddtion_GetData(FYear, Compid)
-                objRemote.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -85,7 +85,9 @@ Public Class ValueAddtion_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 37)
+                msgresult = ShowMessageError(ex, 37)
+            Finally
+                If objRemote IsNot Nothing Then objRemote.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
