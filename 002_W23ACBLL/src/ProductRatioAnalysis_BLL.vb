@@ -37,7 +37,6 @@ Public Class ProductRatioAnalysis_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Insert = Me.objGetRemotClassObject.ProductRatioAnalysis__Insert(Me.ArrListProductRatioAnalysis, webexception, Compid)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 ' Yes leads to the exit prompt, where No resets the answer to None so the loop
@@ -53,6 +52,10 @@ Public Class ProductRatioAnalysis_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -62,12 +65,12 @@ Public Class ProductRatioAnalysis_BLL
         ' Returned as an empty DataSet if no attempt succeeds.
         Dim result As New DataSet
         Do
+            Dim obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim obj As New W23ACDALC.GetRemotClassObject
+                obj = New W23ACDALC.GetRemotClassObject
                 result = obj.ProductRatioAnalysis_GetData(FYear, ProductID, Compid)
-                obj.Dispose()
                 Exit Do
-            Catch obj As System.Net.Sockets.SocketException
+            Catch ex As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
                 If Me.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                     Me.DialogResult = ShowMessageExit()
@@ -80,6 +83,9 @@ Public Class ProductRatioAnalysis_BLL
             Catch ex As Exception
                 ' The error dialog's answer stays in this local and does not feed the loop test.
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
         Return result
