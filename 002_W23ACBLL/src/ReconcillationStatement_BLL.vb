@@ -38,7 +38,6 @@ Public Class ReconcillationStatement_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Insert = Me.objGetRemotClassObject.ReconcillationStatement__Insert(Me.ArrListReStatement, webexception, Compid)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -52,6 +51,10 @@ Public Class ReconcillationStatement_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -62,12 +65,12 @@ Public Class ReconcillationStatement_BLL
         ' An empty DataSet is the result when every attempt fails.
         Dim result As New DataSet
         Do
+            Dim obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim obj As New W23ACDALC.GetRemotClassObject
+                obj = New W23ACDALC.GetRemotClassObject
                 result = obj.ReconcillationStatement_GetData(FYear, Compid)
-                obj.Dispose()
                 Exit Do
-            Catch obj As System.Net.Sockets.SocketException
+            Catch ex As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
                 If Me.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                     Me.DialogResult = ShowMessageExit()
@@ -78,8 +81,11 @@ Public Class ReconcillationStatement_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Shows the error and leaves the stored dialog answer unchanged.
+                ' Shows the error and sets the stored dialog answer to None, so the loop ends.
                 ShowMessageError(ex, cCannotGetData)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
         Return result
