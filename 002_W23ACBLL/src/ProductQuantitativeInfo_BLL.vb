@@ -59,7 +59,6 @@ Public Class ProductQuantitativeInfo_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Insert = Me.objGetRemotClassObject.ProductQuantitativeInfo_DALC_Insert(Me.ArrListProductQuantitativeInfo, webexception, Compid)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 ' Only a Retry answer repeats the call. Yes goes on to the exit prompt, where No
@@ -74,9 +73,13 @@ Public Class ProductQuantitativeInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is stored locally and never read, so the loop ends
-                ' unless the shared field already held Retry.
+                ' The error dialog's answer is stored locally and never read; the shared field
+                ' is set to None so the loop ends.
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -87,12 +90,12 @@ Public Class ProductQuantitativeInfo_BLL
         ' attempt succeeds.
         Dim result As New DataSet
         Do
+            Dim obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                ' A new remote object is created for each attempt and disposed once the read
-                ' returns.
-                Dim obj As New W23ACDALC.GetRemotClassObject
+                ' A new remote object is created for each attempt and disposed when the
+                ' attempt ends.
+                obj = New W23ACDALC.GetRemotClassObject
                 result = obj.ProductQuantitativeInfo_DALC_GetData(FYear, ProductId, Compid)
-                obj.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -106,6 +109,9 @@ Public Class ProductQuantitativeInfo_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
         Return result
@@ -118,7 +124,6 @@ Public Class ProductQuantitativeInfo_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Insert_IndirectTaxReconciliation = Me.objGetRemotClassObject.IndirectTaxReconciliation_DALC_Insert_IndirectTaxReconciliation(Me.ArrListIndirectTax, webexception, Compid)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -132,6 +137,10 @@ Public Class ProductQuantitativeInfo_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error While Inserting Reconcillation Of Indirect Tax")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -141,12 +150,12 @@ Public Class ProductQuantitativeInfo_BLL
         ' Nothing check.
         Dim result As New DataSet
         Do
+            Dim obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim obj As New W23ACDALC.GetRemotClassObject
+                obj = New W23ACDALC.GetRemotClassObject
                 result = obj.IndirectTaxReconciliation_DALC_GetData_IndirectTaxReconciliation(FYear, Compid)
-                obj.Dispose()
                 Exit Do
-            Catch obj As System.Net.Sockets.SocketException
+            Catch ex As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
                 If Me.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                     Me.DialogResult = ShowMessageExit()
@@ -157,9 +166,11 @@ Public Class ProductQuantitativeInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Reports only. The loop then ends unless the shared DialogResult still holds
-                ' Retry from an earlier call.
+                ' Reports the error and sets the shared DialogResult to None, so the loop ends.
                 ShowMessageError(ex, "Error While Fetching Reconcillation Of Indirect Tax")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If obj IsNot Nothing Then obj.Dispose()
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
         Return result
