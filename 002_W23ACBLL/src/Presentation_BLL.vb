@@ -18,8 +18,8 @@ Public Class Presentation_BLL
     Inherits bll_UtilFunction
 
     ''' <summary>
-    ''' Shared by all methods and set only by the dialogs; a successful call leaves it unchanged,
-    ''' and each loop continues only while it equals Retry.
+    ''' Shared by all methods and set by the dialogs, or to None after a non-connection error; a
+    ''' successful call leaves the loop, and each loop continues only while it equals Retry.
     ''' </summary>
     Dim Result As DialogResult
     ''' <summary>
@@ -58,10 +58,11 @@ Public Class Presentation_BLL
     Public Function GetdataPresentation(ByVal Taxonomytype As String, ByVal Compid As Int32) As DataSet
         GetdataPresentation = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetdataPresentation = objDALC_GetProductDetails.Presentation_GetdataPresentation(Taxonomytype, Compid)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -74,6 +75,9 @@ Public Class Presentation_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, constMessageSearchFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -88,8 +92,7 @@ Public Class Presentation_BLL
             Try
                 objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 Insert = objDALC_GetProductDetails.Presentation_Insert(Taxonomytype, Data_PresentationList, Compid, webexception)
-                objDALC_GetProductDetails.Dispose()
-                objDALC_GetProductDetails = Nothing
+                Exit Do
 
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
@@ -104,6 +107,10 @@ Public Class Presentation_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, constMessageInsertFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+                objDALC_GetProductDetails = Nothing
             End Try
         Loop While Result = DialogResult.Retry
 
@@ -119,8 +126,7 @@ Public Class Presentation_BLL
             Try
                 objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 InsertCalculation = objDALC_GetProductDetails.Calculation_Insert(Taxonomytype, Data_PresentationList, Compid, webexception)
-                objDALC_GetProductDetails.Dispose()
-                objDALC_GetProductDetails = Nothing
+                Exit Do
 
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
@@ -135,6 +141,10 @@ Public Class Presentation_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, constMessageInsertFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+                objDALC_GetProductDetails = Nothing
             End Try
         Loop While Result = DialogResult.Retry
 
@@ -151,10 +161,11 @@ Public Class Presentation_BLL
     Public Function GetdataPresentation(ByVal Fyear As Int32, ByVal Compid As Int32) As DataSet
         GetdataPresentation = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetdataPresentation = objDALC_GetProductDetails.Presentation_GetdataPresentation(Fyear, Compid)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -167,6 +178,9 @@ Public Class Presentation_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, constMessageSearchFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -182,10 +196,11 @@ Public Class Presentation_BLL
     Public Function GetdataPresentationAOC4(ByVal Fyear As Int32, ByVal Compid As Int32) As DataSet
         GetdataPresentationAOC4 = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetdataPresentationAOC4 = objDALC_GetProductDetails.XmlStructureMas_DALCGetdataPresentation(Fyear)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -198,6 +213,9 @@ Public Class Presentation_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, constMessageSearchFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -216,10 +234,11 @@ Public Class Presentation_BLL
         ' The test is inclusive, so Fyear 2016 takes this branch.
         If Fyear >= 2016 Then
             Do
+                Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
                 Try
-                    Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                    objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                     GetdataPDFGeneration = objDALC_GetProductDetails.Presentation_GetdataPDFGeneration(BSType, 2016, Compid)
-                    objDALC_GetProductDetails.Dispose()
+                    Exit Do
                 Catch ex As SocketException
                     ' OK followed by Yes sets Result to Cancel and ends the loop; after a failed
                     ' first attempt that returns the empty DataSet created above.
@@ -234,16 +253,20 @@ Public Class Presentation_BLL
                     End If
                 Catch ex As Exception
                     ShowMessageError(ex, constMessageSearchFailed)
+                    Result = DialogResult.None
+                Finally
+                    If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
                 End Try
             Loop While Result = DialogResult.Retry
 
         Else
             ' Same retry loop as the first branch, run against the other service method.
             Do
+                Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
                 Try
-                    Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                    objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                     GetdataPDFGeneration = objDALC_GetProductDetails.XmlStructureMas_DALC_GetdataPDFGeneration(BSType, 2018)
-                    objDALC_GetProductDetails.Dispose()
+                    Exit Do
                 Catch ex As SocketException
                     Result = ShowMessageSrvConn()
                     If Result = DialogResult.OK Then
@@ -256,6 +279,9 @@ Public Class Presentation_BLL
                     End If
                 Catch ex As Exception
                     ShowMessageError(ex, constMessageSearchFailed)
+                    Result = DialogResult.None
+                Finally
+                    If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
                 End Try
             Loop While Result = DialogResult.Retry
         End If
@@ -272,10 +298,11 @@ Public Class Presentation_BLL
     Public Function GetdataPDFGenerationAOC4() As DataSet
         GetdataPDFGenerationAOC4 = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetdataPDFGenerationAOC4 = objDALC_GetProductDetails.XmlStructureMas_DALCGetdataPDFGenerationAOC4()
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -288,6 +315,9 @@ Public Class Presentation_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, constMessageSearchFailed)
+                Result = DialogResult.None
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
