@@ -36,10 +36,11 @@ Partial Public Class XmlStructureMas_BLL
         ' Do without testing messageResult, so only a caught exception ever reaches the loop
         ' condition.
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
                 ' A new remote object is built on every pass, so a repeated pass never reuses
                 ' the object whose call failed.
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ' The designation set becomes the result container, and the form tables are
                 ' appended to it rather than to the empty set. If this call returned Nothing,
                 ' the Tables.Add below would raise a NullReferenceException, which the general
@@ -67,9 +68,7 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                ' Dispose is reached only after every step above has succeeded. Exit Do then
-                ' leaves the loop directly.
-                RemotClass_Obj.Dispose()
+                ' Exit Do leaves the loop directly; Finally disposes the remote object.
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 ' The connection dialog's reply goes into the shared field. If it is not the
@@ -91,6 +90,8 @@ Partial Public Class XmlStructureMas_BLL
                 ' depends on whatever an earlier socket failure in any method of this instance
                 ' stored in the shared field.
                 ShowMessageError(ex, "At Form23A for basic details of assessee.")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8916
         ' Returns whatever ds holds when the loop ends: the merged set after success. After a
@@ -107,8 +108,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form66 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ' Runs before the Form66 call, so a failure in the form call still leaves ds
                 ' holding the designation tables when the method returns.
                 ds = RemotClass_Obj.Desig_GetDesigData()
@@ -124,7 +126,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 ' The constants tested in this handler belong to this method alone. Changing
@@ -141,6 +142,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Form23A for basic details of assessee.")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8932
         Return ds
@@ -154,15 +157,15 @@ Partial Public Class XmlStructureMas_BLL
     Public Function GetData_ProductService() As DataSet
         Dim ds As DataSet = New DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ' The remote result replaces the empty set outright. If the remote call
                 ' returns Nothing, this method returns Nothing, and a caller binding the
                 ' result to a control must check for it.
                 ds = RemotClass_Obj.GetData_ProductService
                 ' No table is copied here, so the returned set is the remote object's own
                 ' DataSet rather than a detached copy.
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -176,6 +179,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Basic_Form23A ERRor to get the table for  ComboBox Items of ProductService.")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8948
         Return ds
@@ -189,8 +194,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form20B As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form20B = RemotClass_Obj.GetData_XmlStructure_Form20B(Fyear)
                 If dset_Form20B IsNot Nothing Then
@@ -203,7 +209,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 ' A second SocketException on a later pass shows the connection dialog again,
@@ -219,6 +224,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At   Class=XmlStructure_BLL, Function=GetData_XmlStructure_Form20B")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8964
         Return ds
@@ -233,8 +240,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form17 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form17 = RemotClass_Obj.GetData_NameOfChrgHldr_Form17(Fyear)
                 If dset_Form17 IsNot Nothing Then
@@ -247,7 +255,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 ' A socket failure here overwrites any reply left in the shared field by an
@@ -263,6 +270,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_NameOfChrgHldr_Form17")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8980
         Return ds
@@ -276,8 +285,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form8 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form8 = RemotClass_Obj.GetData_NameOfCategory_Form8(Fyear)
                 If dset_Form8 IsNot Nothing Then
@@ -291,7 +301,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
                 End If
 
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -305,6 +314,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_NameOfCategory_Form8")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 8996
         Return ds
@@ -319,8 +330,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form23 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form23 = RemotClass_Obj.GetData_PurposeOfReso_Form23(Fyear)
                 If dset_Form23 IsNot Nothing Then
@@ -333,7 +345,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -347,6 +358,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_PurposeOfReso_Form23")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9012
         Return ds
@@ -360,8 +373,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form23 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form23 = RemotClass_Obj.GetData_IndusAct_Form23(Fyear)
                 If dset_Form23 IsNot Nothing Then
@@ -375,7 +389,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -389,6 +402,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL  Function=GetData_IndusAct_Form32")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9028
         Return ds
@@ -402,8 +417,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form17 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ' Desig_GetDesigData is called here without parentheses. Visual Basic allows
                 ' that for a parameterless call, so it is the same call the other methods
                 ' make.
@@ -429,7 +445,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -443,6 +458,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_Form18_Roc")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9044
         Return ds
@@ -456,8 +473,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form17 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData
                 dset_Form17 = RemotClass_Obj.FormINC_DALC_FormINCsubwork()
                 If dset_Form17 IsNot Nothing Then
@@ -471,7 +489,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
 
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -485,6 +502,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "TempData_SubWork")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9060
         Return ds
@@ -498,8 +517,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form17 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData
                 dset_Form17 = RemotClass_Obj.GetData_Form18_District()
                 If dset_Form17 IsNot Nothing Then
@@ -513,7 +533,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -527,6 +546,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_Form18_District")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9076
         Return ds
@@ -541,8 +562,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form17 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_Form17 = RemotClass_Obj.GetData_CountryCodeMaster()
                 If dset_Form17 IsNot Nothing Then
@@ -556,7 +578,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
                 End If
 
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -570,6 +591,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_CountryCodeMaster")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9092
         Return ds
@@ -583,8 +606,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_Form23B As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_Form23B = RemotClass_Obj.GetData_XmlStructure_Form23B(Fyear)
@@ -600,7 +624,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
                 End If
 
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -614,6 +637,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_Form23B")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9108
         Return ds
@@ -627,8 +652,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormCHG4 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_FormCHG4 = RemotClass_Obj.GetData_XmlStructure_FormCHG4(Fyear)
 
@@ -651,7 +677,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -665,6 +690,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormCHG4")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9124
         Return ds
@@ -677,8 +704,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_PAS3 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_PAS3 = RemotClass_Obj.GetData_XmlStructure_FormPAS3(Fyear)
                 If dset_PAS3 IsNot Nothing Then
@@ -692,7 +720,6 @@ Partial Public Class XmlStructureMas_BLL
 
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -706,6 +733,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormPAS3")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9140
         Return ds
@@ -718,8 +747,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormADT1 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ' Called without parentheses, this is still the parameterless designation
                 ' fetch used by the other methods.
                 ds = RemotClass_Obj.Desig_GetDesigData
@@ -732,7 +762,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -746,6 +775,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormADT1")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9156
         Return ds
@@ -760,8 +791,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormINC As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 ' Fyear goes straight to the remote call. This method applies no default when
                 ' the year is zero or negative.
@@ -774,7 +806,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -788,6 +819,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormADT1")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9172
         Return ds
@@ -801,8 +834,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormINC1 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData
 
                 dset_FormINC1 = RemotClass_Obj.GetData_XmlStructure_FormINC_1(Fyear)
@@ -824,7 +858,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -838,6 +871,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormINC_1")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9188
         Return ds
@@ -851,8 +886,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormDpt3 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_FormDpt3 = RemotClass_Obj.GetData_XMLStructre_FormDPT3(Fyear)
@@ -867,7 +903,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -881,6 +916,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetXmlStructure_FormDpt3")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9204
         Return ds
@@ -894,8 +931,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormMGT15 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_FormMGT15 = RemotClass_Obj.GetData_XMLStructre_FormMGT15(Fyear)
@@ -910,7 +948,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -924,6 +961,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XMLStructure_FormMGT15")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9220
         Return ds
@@ -938,8 +977,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormINC22 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
                 dset_FormINC22 = RemotClass_Obj.GetData_XmlStructure_FormINC22(Fyear)
                 If dset_FormINC22 IsNot Nothing Then
@@ -979,7 +1019,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -993,6 +1032,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormINC22")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9236
         Return ds
@@ -1006,8 +1047,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_FormINC22 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_FormINC22 = RemotClass_Obj.GetData_XmlStructure_FormSH7(Fyear)
@@ -1054,7 +1096,6 @@ Partial Public Class XmlStructureMas_BLL
 
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1068,6 +1109,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_Bll Function=GetData_XmlStructure_FormSH7")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9252
         Return ds
@@ -1081,8 +1124,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormGNL2 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormGNL2 = RemotClass_Obj.GetData_XmlStructure_FormGNL2(Fyear)
@@ -1112,7 +1156,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
 
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1126,6 +1169,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormGNL2")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9268
         Return ds
@@ -1139,8 +1184,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormGNL3 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormGNL3 = RemotClass_Obj.GetData_XmlStructure_FormGNL3(Fyear)
@@ -1163,7 +1209,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1177,6 +1222,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=Xml_Structure_BLL Function=GetData_XmlStructure_FormGNL3")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9284
         Return ds
@@ -1193,8 +1240,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormMGT14 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormMGT14 = RemotClass_Obj.GetData_XmlStructure_FormMGT14(Fyear)
@@ -1254,7 +1302,6 @@ Partial Public Class XmlStructureMas_BLL
                     End If
 
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1268,6 +1315,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormMGT14")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9300
         Return ds
@@ -1281,8 +1330,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormDir12 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormDir12 = RemotClass_Obj.GetData_XmlStructure_FormDIR12(Fyear)
@@ -1302,7 +1352,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1316,6 +1365,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormDIR12")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9316
         Return ds
@@ -1328,8 +1379,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormDir3 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormDir3 = RemotClass_Obj.GetData_XmlStructure_FormDIR3()
@@ -1353,7 +1405,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1367,6 +1418,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormDIR12")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9332
         Return ds
@@ -1381,8 +1434,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormDir3 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormDir3 = RemotClass_Obj.GetData_XmlStructure_FormDIR3KYC()
@@ -1406,7 +1460,6 @@ Partial Public Class XmlStructureMas_BLL
                         ds.AcceptChanges()
                     End If
                 End If
-                RemotClass_Obj.Dispose()
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1420,6 +1473,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_BLL Function=GetData_XmlStructure_FormDIR3KYC")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9348
         Return ds
@@ -1436,8 +1491,9 @@ Partial Public Class XmlStructureMas_BLL
         Dim ds As New DataSet
         Dim dset_XmlStructure_FormCHG1 As DataSet
         Do
+            Dim RemotClass_Obj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim RemotClass_Obj As New W23ACDALC.GetRemotClassObject
+                RemotClass_Obj = New W23ACDALC.GetRemotClassObject
                 ds = RemotClass_Obj.Desig_GetDesigData()
 
                 dset_XmlStructure_FormCHG1 = RemotClass_Obj.GetData_XmlStructure_FormCHG1(Fyear)
@@ -1485,9 +1541,7 @@ Partial Public Class XmlStructureMas_BLL
 
 
 
-                ' Dispose runs only once all five checks are done without an exception, just
-                ' before the loop is left.
-                RemotClass_Obj.Dispose()
+                ' The loop is left once all five checks are done without an exception.
                 Exit Do
             Catch sckex As System.Net.Sockets.SocketException
                 messageResult = ShowMessageSrvConn()
@@ -1501,6 +1555,8 @@ Partial Public Class XmlStructureMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "At Class=XmlStructure_Bll Function=GetData_XmlStructure_FormCHG1")
+            Finally
+                If RemotClass_Obj IsNot Nothing Then RemotClass_Obj.Dispose()
             End Try
         Loop While messageResult = 9364
         Return ds
