@@ -145,19 +145,18 @@ Partial Public Class WordUtility_BLL
     ''' </summary>
     Public Function InsertTemplate(ByRef webexception As BrasatiaException.BrasatiaException) As Integer
         Dim iRetValue As Integer
-        ' The loop repeats only while rv holds Retry. rv is an instance field, so a value left by
-        ' an earlier call, or by the dialogs below, decides whether another attempt is made.
+        ' The loop repeats only while rv holds Retry, as set by the dialogs below on a failed
+        ' attempt.
         Do
             Try
 
-                ' A fresh proxy is created for each attempt. It is disposed only after the remote
-                ' call returns normally; when the call throws, control jumps to a Catch before
-                ' Dispose runs.
+                ' A fresh proxy is created for each attempt. It is disposed in the Finally block,
+                ' whether the remote call returns normally or throws.
                 objGetRemotClassObject = New GetRemotClassObject
                 ' webexception is passed ByRef so the data layer's call can set error details that
                 ' the caller then reads.
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_InsertTemplate(List_TemplateMas, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 ' The server-connection dialog's answer is stored in rv. It feeds the loop
                 ' condition directly whenever the nested exit prompt is not shown.
@@ -173,9 +172,12 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is not stored here, so rv keeps whatever it held
-                ' before, and that alone decides whether the loop runs again.
-                Me.ShowMessageError(ex, Messages.Word_InsertTemplate)
+                ' The error dialog's answer is stored in rv, so it decides whether the loop runs
+                ' again.
+                rv = Me.ShowMessageError(ex, Messages.Word_InsertTemplate)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return iRetValue
@@ -191,7 +193,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_DeleteTemplate(TempmasterId)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 ' Only a Retry answer from the server dialog leads to the exit prompt here. Any
@@ -207,7 +209,10 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, Messages.Word_DeleteTemplate)
+                rv = ShowMessageError(ex, Messages.Word_DeleteTemplate)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -220,13 +225,13 @@ Partial Public Class WordUtility_BLL
     Public Function GetTemplate(ByVal TempmasterId As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
                 ' This local shadows the class field of the same name, so the proxy created here
                 ' is not visible to any other method.
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetTemplate(TempmasterId)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = Me.ShowMessageSrvConn()
                 ' Here the exit prompt follows an OK answer from the server dialog. A Retry answer
@@ -240,7 +245,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetTemplate)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetTemplate)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return ds
@@ -253,11 +260,11 @@ Partial Public Class WordUtility_BLL
     Public Function GetTemplateMasterlist() As DataSet
         Dim ds As New DataSet()
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetTemplateMasterlist()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -269,7 +276,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetTemplateMasterlist)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetTemplateMasterlist)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return ds
@@ -281,13 +290,13 @@ Partial Public Class WordUtility_BLL
     Public Function GetTemplateMasterdata(ByVal CompId As Integer) As DataSet
         Dim ds As New DataSet()
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 ' CompId is passed straight through; nothing here checks it for zero or negative
                 ' values.
                 ds = objGetRemotClassObject.WordUtility_DALC_GetTemplateMasterdata(CompId)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -299,7 +308,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetTemplateMasterData)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetTemplateMasterData)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return ds
@@ -312,14 +323,14 @@ Partial Public Class WordUtility_BLL
         ' For Board Meeting 18 Jan 2011
         Dim ds As New DataSet()
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetTemplateMasterBoardMeeting()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
-                If rv = Windows.Forms.DialogResult.Retry Then
+                If rv <> Windows.Forms.DialogResult.Retry Then
                     rv = ShowMessageExit()
                     If rv = Windows.Forms.DialogResult.No Then
                         rv = Windows.Forms.DialogResult.OK
@@ -328,10 +339,12 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is discarded. After a non-socket failure the loop
-                ' repeats only if rv already held Retry.
-                Me.ShowMessageError(ex, Messages.Word_GetTemplateBoardMeeting)
+                ' The error dialog's answer is stored in rv. After a non-socket failure the loop
+                ' repeats only if that answer is Retry.
+                rv = Me.ShowMessageError(ex, Messages.Word_GetTemplateBoardMeeting)
 
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return ds
@@ -348,7 +361,7 @@ Partial Public Class WordUtility_BLL
                 ' The comparison turns the numeric result into a Boolean. A result of 3 yields
                 ' True, while 0 or any negative value yields False.
                 iRetValue = (objGetRemotClassObject.WordUtility_DALC_InsertTemplateNode(List_TempNodeData, webexception)) > 0
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 ' Here the exit prompt follows a Cancel answer from the server dialog. A Retry
@@ -362,7 +375,10 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, Messages.Word_InsertTemplateNode)
+                rv = ShowMessageError(ex, Messages.Word_InsertTemplateNode)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return iRetValue
@@ -381,7 +397,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_InsertTemplateNodeBM(List_TempNodeData, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -396,6 +412,9 @@ Partial Public Class WordUtility_BLL
                 ' Storing the error dialog's answer in rv lets that answer decide whether the
                 ' loop, which tests for Cancel, runs again.
                 rv = ShowMessageError(ex, Messages.Word_InsertTemplateNode)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
 
@@ -418,7 +437,7 @@ Partial Public Class WordUtility_BLL
                 ' webexception is passed ByRef here as well, so the check can report its own error
                 ' details to the same object the caller later inspects.
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_CheckResolutionMasterInUse(Id, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -433,6 +452,9 @@ Partial Public Class WordUtility_BLL
                 ' The error dialog's answer goes into rv, so it decides whether another check
                 ' attempt is made.
                 rv = ShowMessageError(ex, Messages.Word_CheckResolutionMasterInUse)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -449,7 +471,7 @@ Partial Public Class WordUtility_BLL
 
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = (objGetRemotClassObject.WordUtility_DALC_InsertTemplateNodeTagData(List_NodeTagData, webexception)) > 0
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -464,6 +486,9 @@ Partial Public Class WordUtility_BLL
                 ' The answer from the error dialog is kept in rv and compared with Cancel to
                 ' choose between another attempt and returning.
                 rv = Me.ShowMessageError(ex, Messages.Word_InsertNodeTagData)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -478,7 +503,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = (objGetRemotClassObject.WordUtility_DALC_InsertTemplateNodeTagDataComp(List_NodeTagData, webexception, CompId)) > 0
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = Me.ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -491,6 +516,9 @@ Partial Public Class WordUtility_BLL
                 End If
             Catch ex As Exception
                 rv = Me.ShowMessageError(ex, Messages.Word_InsertNodeTagDataComp)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -505,7 +533,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetNodeTagData(TempNodeId)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -517,7 +545,10 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetNodeTagData)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetNodeTagData)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return ds
@@ -533,7 +564,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_InsertResolutionType(List_ResolutionTypeMas, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -548,6 +579,9 @@ Partial Public Class WordUtility_BLL
                 ' Keeping the error dialog's answer in rv ties the next attempt to that answer
                 ' rather than to an earlier value.
                 rv = Me.ShowMessageError(ex, Messages.Word_InsertResolutionTypeMaster)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
 
@@ -563,7 +597,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetResolutionTypeMas()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -575,7 +609,10 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetResolutionTypeMas)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetResolutionTypeMas)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return ds
@@ -593,7 +630,7 @@ Partial Public Class WordUtility_BLL
                 ' The data-layer result is used as the method's answer unchanged; when no attempt
                 ' completes, the answer stays False.
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_CheckResolutionTypeInUse(Id, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -608,6 +645,9 @@ Partial Public Class WordUtility_BLL
                 ' The error dialog's answer is stored in rv and tested against Cancel by the loop
                 ' below.
                 rv = ShowMessageError(ex, Messages.Word_CheckResolutionTypeInUse)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -625,7 +665,7 @@ Partial Public Class WordUtility_BLL
                 Try
                     objGetRemotClassObject = New GetRemotClassObject
                     iRetValue = objGetRemotClassObject.WordUtility_DALC_DeleteResolutionType(Id, webexception)
-                    objGetRemotClassObject.Dispose()
+                    Exit Do
                 Catch ex As SocketException
                     rv = ShowMessageSrvConn()
                     If rv = Windows.Forms.DialogResult.Retry Then
@@ -638,6 +678,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 Catch ex As Exception
                     rv = ShowMessageError(ex, Messages.Word_DeleteResolutionType)
+                Finally
+                    If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                    objGetRemotClassObject = Nothing
                 End Try
             Loop While rv = Windows.Forms.DialogResult.Cancel
         Else
@@ -659,7 +702,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_InsertResolutionMas(List_ResolutionMas, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -672,6 +715,9 @@ Partial Public Class WordUtility_BLL
                 End If
             Catch ex As Exception
                 rv = Me.ShowMessageError(ex, Messages.Word_InsertResolutionMaster)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -687,7 +733,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetResolutionMas()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -699,14 +745,16 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetResolutionMasterlist)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetResolutionMasterlist)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return ds
     End Function
     ''' <summary>
-    ''' Loads one resolution by ID. Unlike its neighbours, this loop repeats while rv is Retry, and
-    ''' the error dialog's answer is not stored.
+    ''' Loads one resolution by ID. Unlike its neighbours, this loop repeats while rv is Retry.
     ''' </summary>
     Public Function GetResolutionMasById(ByVal ID As Integer) As DataSet
         Dim ds As DataSet
@@ -714,10 +762,10 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetResolutionMasById(ID)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
-                If rv = Windows.Forms.DialogResult.Retry Then
+                If rv <> Windows.Forms.DialogResult.Retry Then
                     rv = ShowMessageExit()
                     If rv = Windows.Forms.DialogResult.No Then
                         rv = Windows.Forms.DialogResult.OK
@@ -726,7 +774,10 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, Messages.Word_GetResolutionMasById)
+                rv = ShowMessageError(ex, Messages.Word_GetResolutionMasById)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return ds
@@ -743,10 +794,10 @@ Partial Public Class WordUtility_BLL
                 Try
                     objGetRemotClassObject = New GetRemotClassObject
                     iRetValue = objGetRemotClassObject.WordUtility_DALC_DeleteResolutionMas(Id, webexception)
-                    objGetRemotClassObject.Dispose()
+                    Exit Do
                 Catch ex As SocketException
                     rv = ShowMessageSrvConn()
-                    If rv = Windows.Forms.DialogResult.Retry Then
+                    If rv <> Windows.Forms.DialogResult.Retry Then
                         rv = ShowMessageExit()
                         If rv = Windows.Forms.DialogResult.No Then
                             rv = Windows.Forms.DialogResult.OK
@@ -756,6 +807,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 Catch ex As Exception
                     rv = Me.ShowMessageError(ex, Messages.Word_DeleteResolutionType)
+                Finally
+                    If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                    objGetRemotClassObject = Nothing
                 End Try
             Loop While rv = Windows.Forms.DialogResult.Retry
         Else
@@ -780,7 +834,7 @@ Partial Public Class WordUtility_BLL
                 ' their nodes together rather than through separate InsertTemplate and
                 ' InsertTemplateNode calls.
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_InsertTemplateWithNode(List_TemplateMas, List_TempNodeData, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -793,6 +847,9 @@ Partial Public Class WordUtility_BLL
                 End If
             Catch ex As Exception
                 rv = Me.ShowMessageError(ex, Messages.Word_InsertTemplateWithNode)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
         Return iRetValue
@@ -808,11 +865,11 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 Status = objGetRemotClassObject.WordUtility_DALC_InsertFormatSetting(List_FormatSettingMas, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
 
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
-                If rv = Windows.Forms.DialogResult.Retry Then
+                If rv <> Windows.Forms.DialogResult.Retry Then
                     rv = ShowMessageExit()
                     If rv = Windows.Forms.DialogResult.No Then
                         rv = Windows.Forms.DialogResult.OK
@@ -824,6 +881,9 @@ Partial Public Class WordUtility_BLL
                 ' The error dialog's answer is stored in rv, and this loop repeats only while rv
                 ' is Retry.
                 rv = ShowMessageError(ex, Messages.Word_InsertFormatSetting)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
 
         Loop While rv = Windows.Forms.DialogResult.Retry
@@ -837,11 +897,11 @@ Partial Public Class WordUtility_BLL
         ' declared below shadows the class field.
         Dim ds As New DataSet
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 ds = objGetRemotClassObject.WordUtility_DALC_GetDataFormatSetting()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -853,7 +913,9 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                Me.ShowMessageError(ex, Messages.Word_GetDataFormatSetting)
+                rv = Me.ShowMessageError(ex, Messages.Word_GetDataFormatSetting)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
 
@@ -876,14 +938,14 @@ Partial Public Class WordUtility_BLL
         ' instance was created is sent in the one call.
         Dim IsDone As Boolean
         Do
+            Dim objGetRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objGetRemotClassObject As GetRemotClassObject
                 objGetRemotClassObject = New GetRemotClassObject
                 IsDone = objGetRemotClassObject.WordUtility_DALC_Insert_DesignerMas(List_DesignerMas, webexception)
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
-                If rv = Windows.Forms.DialogResult.Retry Then
+                If rv <> Windows.Forms.DialogResult.Retry Then
                     rv = ShowMessageExit()
                     If rv = Windows.Forms.DialogResult.No Then
                         rv = Windows.Forms.DialogResult.OK
@@ -893,6 +955,8 @@ Partial Public Class WordUtility_BLL
                 End If
             Catch ex As Exception
                 rv = ShowMessageError(ex, Messages.Word_InsertDesigner)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
             End Try
         Loop While rv = Windows.Forms.DialogResult.Retry
         Return IsDone
@@ -907,7 +971,7 @@ Partial Public Class WordUtility_BLL
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 GetDesignerData = objGetRemotClassObject.WordUtility_DALC_GetDesignerData()
-                objGetRemotClassObject.Dispose()
+                Exit Do
             Catch ex As SocketException
                 rv = ShowMessageSrvConn()
                 If rv = Windows.Forms.DialogResult.Retry Then
@@ -919,9 +983,11 @@ Partial Public Class WordUtility_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is not kept, so rv's previous value decides whether
-                ' the loop repeats.
-                Me.ShowMessageError(ex, Messages.Word_GetDesigner)
+                ' The error dialog's answer is kept in rv and decides whether the loop repeats.
+                rv = Me.ShowMessageError(ex, Messages.Word_GetDesigner)
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While rv = Windows.Forms.DialogResult.Cancel
     End Function
