@@ -88,8 +88,6 @@ Public Class FormGNL3_BLL
                 ' Assigning to the function name sets the return value; each list is sent whole,
                 ' so a row appears as many times as Add was called for it.
                 Insert = objGetRemotClassObject.FormGNL3_Insert(aryFormGNL3List, aryFormGNL3_KMP_List, aryFormGNL3_2_List, aList_KMP_DeletedID, CompId, webexception)
-                ' Dispose is reached only when the remote call returns without throwing.
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ' A socket failure means the service could not be reached; the user's answer to
@@ -115,6 +113,10 @@ Public Class FormGNL3_BLL
                 ' Failures other than socket errors are shown with a fixed numeric code, and no
                 ' server-connection prompt is offered for them.
                 ShowMessageError(ex, 1)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -126,11 +128,11 @@ Public Class FormGNL3_BLL
         ' when the user stops retrying or another error occurs before the remote call returns.
         GetData = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 ' The service's DataSet replaces the empty one only when this call completes.
                 GetData = objRemotClassObject.FormGNL3_DALC_GetData(Compid, FYear)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ' Server-unreachable handling is the same as in Insert: Retry loops, and Cancel
@@ -147,6 +149,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5840)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -157,11 +162,11 @@ Public Class FormGNL3_BLL
     Public Function GetData_FormGNL3(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         GetData_FormGNL3 = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 ' The three arguments go to the service in the same order they are received.
                 GetData_FormGNL3 = objRemotClassObject.FormGNL3_DALC_GetDataForFormGNL3(Compid, _frmtype, ValueOfID)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -176,6 +181,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5840)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -187,10 +195,10 @@ Public Class FormGNL3_BLL
     Public Function GetData_FormGNL3_KMP(ByVal Compid As Integer) As DataSet
         GetData_FormGNL3_KMP = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData_FormGNL3_KMP = objRemotClassObject.FormGNL3_DALC_GetDataForFormGNL3_KMP(Compid)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -205,6 +213,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5871)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -217,10 +228,10 @@ Public Class FormGNL3_BLL
     Public Function GetData_FormGNL3_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormGNL3_Gen = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData_FormGNL3_Gen = objRemotClassObject.FormGNL3_GetData_FormGNL3_Gen(FYear, ID_tbl2, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -235,6 +246,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5910)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -246,10 +260,10 @@ Public Class FormGNL3_BLL
     ''' </summary>
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer) As Boolean
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 CheckRecordExist = objRemotClassObject.FormGNL3_CheckRecordExist(FYear, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -264,6 +278,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 3879)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
 
@@ -275,10 +292,10 @@ Public Class FormGNL3_BLL
     Public Function GetMasterdata(ByVal CompId As Integer, ByVal FYear As Integer) As DataSet
         GetMasterdata = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetMasterdata = objRemotClassObject.FormGNL3_DALC_GetMasterdata(CompId, FYear)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -293,6 +310,9 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 3912)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -309,7 +329,6 @@ Public Class FormGNL3_BLL
                 ' each attempt.
                 objGetRemotClassObject = New GetRemotClassObject
                 DeleteRec = objGetRemotClassObject.FormGNL3_DALC_DeleteRec(id, CompId, webexception)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -324,6 +343,10 @@ Public Class FormGNL3_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 52)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -374,7 +397,6 @@ Public Class FormII
                 objGetRemotClassObject = New GetRemotClassObject
                 ' Errors reported by the service reach the caller through the ByRef webexception.
                 Insert = objGetRemotClassObject.FormII_Insert(aryFormIIList, CompId, webexception)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -390,6 +412,10 @@ Public Class FormII
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 1)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -401,10 +427,10 @@ Public Class FormII
     Public Function GetData(FrmType As String, FYear As Integer, CompId As Integer) As DataSet
         GetData = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData = objRemotClassObject.FormII_GetData(FrmType, FYear, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -419,6 +445,9 @@ Public Class FormII
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5951)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -485,7 +514,6 @@ Public Class FormMBP1_BLL
                 ' The service receives webexception before arr_RowsDeleted, which is a different
                 ' order from this method's own parameters and from the GNL3 call.
                 Insert = objGetRemotClassObject.FormMBP1_Insert(aryFormMBP1List, aryFormMBP1_2List, CompId, webexception, arr_RowsDeleted)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -501,6 +529,10 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 1)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -512,10 +544,10 @@ Public Class FormMBP1_BLL
     Public Function GetData(ByVal Compid As Integer, ByVal FYear As Integer) As DataSet
         GetData = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData = objRemotClassObject.FormMBP1_DALC_GetData(Compid, FYear)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -530,6 +562,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5978)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -541,10 +576,10 @@ Public Class FormMBP1_BLL
     Public Function GetData_FormMBP1(ByVal Compid As Integer, ByVal _frmtype As String, Optional ByVal ValueOfID As Integer = -1) As DataSet
         GetData_FormMBP1 = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData_FormMBP1 = objRemotClassObject.FormMBP1_DALC_GetDataForFormMBP1(Compid, _frmtype, ValueOfID)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -559,6 +594,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 5978)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -569,10 +607,10 @@ Public Class FormMBP1_BLL
     ''' </summary>
     Public Function CheckRecordExist(ByVal FYear As Integer, ByVal CompId As Integer) As Boolean
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 CheckRecordExist = objRemotClassObject.FormMBP1_CheckRecordExist(FYear, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -587,6 +625,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 3879)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
 
@@ -598,10 +639,10 @@ Public Class FormMBP1_BLL
     Public Function GetMasterdata(ByVal CompId As Integer, ByVal FYear As Integer) As DataSet
         GetMasterdata = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetMasterdata = objRemotClassObject.FormMBP1_DALC_GetMasterdata(CompId, FYear)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -616,6 +657,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 3912)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -626,10 +670,10 @@ Public Class FormMBP1_BLL
     Public Function Getdirdetailsdata(ByVal id As Integer, ByVal CompId As Integer) As DataSet
         Getdirdetailsdata = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 Getdirdetailsdata = objRemotClassObject.Formdirectordetails(id, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -644,6 +688,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 6009)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -654,10 +701,10 @@ Public Class FormMBP1_BLL
     Public Function GetData_FormMBP1_Gen(ByVal FYear As Integer, ByVal ID_tbl2 As Integer, ByVal CompId As Integer) As DataSet
         GetData_FormMBP1_Gen = New DataSet
         Do
+            Dim objRemotClassObject As GetRemotClassObject = Nothing
             Try
-                Dim objRemotClassObject As New GetRemotClassObject
+                objRemotClassObject = New GetRemotClassObject
                 GetData_FormMBP1_Gen = objRemotClassObject.FormMBP1_GetData_FormMBP1_Gen(FYear, ID_tbl2, CompId)
-                objRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -672,6 +719,9 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 3838)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objRemotClassObject IsNot Nothing Then objRemotClassObject.Dispose()
             End Try
 
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
@@ -688,7 +738,6 @@ Public Class FormMBP1_BLL
                 objGetRemotClassObject = New GetRemotClassObject
                 ' Uses the proxy field, as Insert does; a new instance is created on each attempt.
                 DeleteRec = objGetRemotClassObject.FormMBP1_DALC_DeleteRec(id, CompId, webexception)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch Sockex As Net.Sockets.SocketException
                 ResponseResult = ShowMessageSrvConn()
@@ -703,6 +752,10 @@ Public Class FormMBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 52)
+                ResponseResult = Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While ResponseResult = Windows.Forms.DialogResult.Retry
     End Function
