@@ -46,7 +46,7 @@ Public Class WordDocMaster_BLL
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -67,14 +67,14 @@ Public Class WordDocMaster_BLL
         ' The empty DataSet is what a caller receives if every attempt fails.
         GetData = New DataSet
         Do
+            Dim objRemote As GetRemotClassObject = Nothing
             Try
-                Dim objRemote As New GetRemotClassObject
+                objRemote = New GetRemotClassObject
                 GetData = objRemote.WordDocMaster_GetData(FrmType, Fyear, Compid)
-                objRemote.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -83,7 +83,9 @@ Public Class WordDocMaster_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 37)
+                msgresult = ShowMessageError(ex, 37)
+            Finally
+                If objRemote IsNot Nothing Then objRemote.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -101,7 +103,7 @@ Public Class WordDocMaster_BLL
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
                 If Not IsNothing(Obj_DALC) Then Obj_DALC.Dispose()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -110,9 +112,9 @@ Public Class WordDocMaster_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The answer from ShowMessageError is not stored. The loop condition uses whatever
-                ' value msgresult already holds.
-                ShowMessageError(ex, 9969)
+                ' The answer from ShowMessageError is stored, so it decides whether the loop runs
+                ' again.
+                msgresult = ShowMessageError(ex, 9969)
             End Try
             If Not IsNothing(Obj_DALC) Then Obj_DALC.Dispose()
         Loop While msgresult = Windows.Forms.DialogResult.Retry
@@ -130,7 +132,7 @@ Public Class WordDocMaster_BLL
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
