@@ -16,8 +16,8 @@ Partial Public Class DirectorMaster
     Inherits bll_UtilFunction
 
     ''' <summary>
-    ''' Shared by every retry loop in the class and kept between calls. A Retry left here by one
-    ''' method's socket failure is still present when another method tests its loop condition.
+    ''' Shared by every retry loop in the class and kept between calls. Every handler sets it before
+    ''' a loop condition is tested, so a Retry left here by one method does not repeat another.
     ''' </summary>
     Dim msgresult As DialogResult
     Public Data_DirectMaster As DirectorMas
@@ -102,7 +102,6 @@ Partial Public Class DirectorMaster
                     objDirectorListDALC = New GetRemotClassObject()
 
                     Insert = objDirectorListDALC.DirectorList_Insert(DirectorMasterList, DirectorAddressList, DirectorAddList, CompId, webexception)
-                    objDirectorListDALC.Dispose()
                 Else
                     webexception = objException
                 End If
@@ -125,6 +124,10 @@ Partial Public Class DirectorMaster
                 ' An empty DirectorMasterList fails inside isdirecetorexist and ends up here.
                 ' Insert stays False.
                 ShowMessageError(ex, ConstTitleAddMsg)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
 
         Loop While msgresult = Windows.Forms.DialogResult.Retry
@@ -138,7 +141,6 @@ Partial Public Class DirectorMaster
                 ' This path skips the DIN check and sends additional details, correspondence
                 ' addresses and plain addresses.
                 InsertAdd = objDirectorListDALC.DirectorList_InsertAdd(DirectorAdddetail, DirectorCorrespAddList, DirectorAddList, CompId, webexception)
-                objDirectorListDALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -153,6 +155,10 @@ Partial Public Class DirectorMaster
 
             Catch ex As Exception
                 ShowMessageError(ex, "(B_DMas018)Error occured while adding record.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
 
         Loop While msgresult = Windows.Forms.DialogResult.Retry
@@ -163,11 +169,11 @@ Partial Public Class DirectorMaster
         ' set.
         GetDirectorList = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
 
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 GetDirectorList = Datalayerobj.DirectorList_GetList(CompId)
-                Datalayerobj.Dispose()
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -182,6 +188,9 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, CONST_DATAGET)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -192,10 +201,10 @@ Partial Public Class DirectorMaster
     Public Function GetCompDetails(ByVal CompId As Integer) As DataSet
         GetCompDetails = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 GetCompDetails = Datalayerobj.CompDetails_GetCompDetails(CompId)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -209,6 +218,9 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, CONST_DATAGET)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
 
@@ -217,10 +229,10 @@ Partial Public Class DirectorMaster
     Public Function Getdetail(ByVal Director_ID As Integer, ByVal CompId As Integer) As DataSet
         Getdetail = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 Getdetail = Datalayerobj.DirectorList_GetDetail(Director_ID, CompId)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -234,6 +246,9 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Error occured while getting detail.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -241,10 +256,10 @@ Partial Public Class DirectorMaster
     Public Function Getdetailadd(ByVal Director_ID As Integer, ByVal CompId As Integer) As DataSet
         Getdetailadd = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 Getdetailadd = Datalayerobj.DirectorList_GetDetailAdd(Director_ID, CompId)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -258,6 +273,9 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "(B_DMas126)Error occured while getting data.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -269,10 +287,10 @@ Partial Public Class DirectorMaster
     Public Function Getdetaildir(ByVal Director_ID As String, ByVal CompId As Integer) As DataSet
         Getdetaildir = New DataSet
         Do
+            Dim Datalayerobj As GetRemotClassObject = Nothing
             Try
-                Dim Datalayerobj As New GetRemotClassObject
+                Datalayerobj = New GetRemotClassObject
                 Getdetaildir = Datalayerobj.DirectorList_Getdetaildir(Director_ID, CompId)
-                Datalayerobj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -286,6 +304,9 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Error occured while getting detail.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If Datalayerobj IsNot Nothing Then Datalayerobj.Dispose()
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -323,7 +344,6 @@ Partial Public Class DirectorMaster
             Try
                 objDirectorListDALC = New GetRemotClassObject()
                 CheckDirectorExist = objDirectorListDALC.DirectorList_CheckDirectorExist(DIN, Compid)
-                objDirectorListDALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -337,6 +357,10 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Error occured while checking record.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -350,7 +374,6 @@ Partial Public Class DirectorMaster
                 If DrctDINExist(CompId) Then
                     objDirectorListDALC = New GetRemotClassObject()
                     Update = objDirectorListDALC.DirectorList_Update(DirectorMasterList, DirectorAddressList, DirectorAddList, CompId, webexception)
-                    objDirectorListDALC.Dispose()
                 Else
                     webexception = objException
                 End If
@@ -368,6 +391,10 @@ Partial Public Class DirectorMaster
 
             Catch ex As Exception
                 ShowMessageError(ex, ConstTitleEdtMsg)
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -379,7 +406,6 @@ Partial Public Class DirectorMaster
 
                 ' Sends only the additional details and addresses. No DIN check is made.
                 UpdateAdd = objDirectorListDALC.DirectorList_UpdateAdd(DirectorAdddetail, DirectorAddList, CompId, webexception)
-                objDirectorListDALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -394,6 +420,10 @@ Partial Public Class DirectorMaster
 
             Catch ex As Exception
                 ShowMessageError(ex, "(B_DMas018)Error occured while updating record.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
 
         Loop While msgresult = Windows.Forms.DialogResult.Retry
@@ -429,7 +459,6 @@ Partial Public Class DirectorMaster
                 objDirectorListDALC = New GetRemotClassObject()
                 ' The Integer ID is sent as a string, for example 42 becomes "42".
                 CheckDrctDINExist = objDirectorListDALC.DirectorList_CheckDINExist(DIN, CStr(ID), Compid)
-                objDirectorListDALC.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 msgresult = ShowMessageSrvConn()
@@ -443,6 +472,10 @@ Partial Public Class DirectorMaster
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "(B_DMas115)Error occured while checking record.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -456,7 +489,6 @@ Partial Public Class DirectorMaster
             Try
                 objDirectorListDALC = New GetRemotClassObject()
                 DeleteRec = objDirectorListDALC.DirectorListList_DeleteRec(ID, CompID)
-                objDirectorListDALC.Dispose()
                 Exit Do
 
             Catch ex As Net.Sockets.SocketException
@@ -472,6 +504,10 @@ Partial Public Class DirectorMaster
 
             Catch ex As Exception
                 ShowMessageError(ex, "(B_DMas015)Error occured while deleting record.")
+                msgresult = Windows.Forms.DialogResult.None
+            Finally
+                If objDirectorListDALC IsNot Nothing Then objDirectorListDALC.Dispose()
+                objDirectorListDALC = Nothing
             End Try
 
         Loop While msgresult = Windows.Forms.DialogResult.Retry
