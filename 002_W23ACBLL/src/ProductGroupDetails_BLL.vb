@@ -139,11 +139,12 @@ Public Class ProductGroupDetails_BLL
         ' loop runs again with a new proxy. If it had returned OK and then Yes, Result would
         ' become Cancel and the empty DataSet would be returned.
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
                 ' This local hides the field of the same name, so the field is not touched here.
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetData = objDALC_GetProductDetails.ProductGroupDetails_GetData(Compid)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -155,7 +156,9 @@ Public Class ProductGroupDetails_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, constMessageSearchFailed)
+                Result = ShowMessageError(ex, constMessageSearchFailed)
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -184,8 +187,7 @@ Public Class ProductGroupDetails_BLL
             End If
 
         Catch ex As Exception
-            ' The error dialog's answer is stored in Result, so it carries into the loop test of
-            ' the next looping method called on this object.
+            ' The error dialog's answer is stored in Result.
             Result = ShowMessageError(ex, constMessageDeleteFailed)
         End Try
     End Function
@@ -205,8 +207,7 @@ Public Class ProductGroupDetails_BLL
                 objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 InsertProducts = objDALC_GetProductDetails.ProductGroupDetails_InsertProducts(Data_ProductList,
                                                                                               webexception, CompId)
-                objDALC_GetProductDetails.Dispose()
-                objDALC_GetProductDetails = Nothing
+                Exit Do
 
             Catch ex As SocketException
                 ' Only the connection dialog is shown here, with no exit prompt; a Retry answer
@@ -214,7 +215,10 @@ Public Class ProductGroupDetails_BLL
                 Result = ShowMessageSrvConn()
 
             Catch ex As Exception
-                ShowMessageError(ex, constMessageInsertFailed)
+                Result = ShowMessageError(ex, constMessageInsertFailed)
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+                objDALC_GetProductDetails = Nothing
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -229,10 +233,11 @@ Public Class ProductGroupDetails_BLL
     Public Function GetDatawithProducts(ByVal Compid As Integer) As DataSet
         GetDatawithProducts = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetDatawithProducts = objDALC_GetProductDetails.ProductGroupDetails_GetDatawithProducts(Compid)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -244,7 +249,9 @@ Public Class ProductGroupDetails_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, constMessageSearchFailed)
+                Result = ShowMessageError(ex, constMessageSearchFailed)
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
@@ -291,10 +298,11 @@ Public Class ProductGroupDetails_BLL
     Public Function GetProductGroupdetailAuditdata(ByVal Fyear As Int32, ByVal CompId As Int32) As DataSet
         GetProductGroupdetailAuditdata = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetProductGroupdetailAuditdata = objDALC_GetProductDetails.ProductGroupDetails_GetProductGroupdetailAuditdata(Fyear, CompId)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -306,7 +314,9 @@ Public Class ProductGroupDetails_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, constMessageSearchFailed)
+                Result = ShowMessageError(ex, constMessageSearchFailed)
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
 
@@ -386,10 +396,11 @@ Public Class ProductGroupDetails_BLL
     Public Function GetDataComplianceQuantInfo(ByVal FYear As Integer, ByVal Compid As Integer) As DataSet
         GetDataComplianceQuantInfo = New DataSet
         Do
+            Dim objDALC_GetProductDetails As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                Dim objDALC_GetProductDetails As New W23ACDALC.GetRemotClassObject
+                objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
                 GetDataComplianceQuantInfo = objDALC_GetProductDetails.ProductGroupDetails_GetComplianceQuntInfo(FYear, Compid)
-                objDALC_GetProductDetails.Dispose()
+                Exit Do
             Catch ex As SocketException
                 Result = ShowMessageSrvConn()
                 If Result = DialogResult.OK Then
@@ -401,7 +412,9 @@ Public Class ProductGroupDetails_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, constMessageSearchFailed)
+                Result = ShowMessageError(ex, constMessageSearchFailed)
+            Finally
+                If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
             End Try
         Loop While Result = DialogResult.Retry
     End Function
