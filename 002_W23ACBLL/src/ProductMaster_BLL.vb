@@ -48,7 +48,6 @@ Public Class ProductMaster_BLL
                 If Me.CheckBeforeInsert Then
                     Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                     Insert = Me.objGetRemotClassObject.ProductMas_Insert(Me.ArrListProductMas, webexception)
-                    Me.objGetRemotClassObject.Dispose()
                 End If
                 ' A failed duplicate check also reaches this line, so a duplicate ends the loop
                 ' without any remote insert.
@@ -64,9 +63,12 @@ Public Class ProductMaster_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The stored dialog answer is not changed here, so the loop continues only if it
-                ' already held Retry.
+                ' The stored dialog answer is cleared here, so the loop does not continue.
                 ShowMessageError(ex, cCannotInsert)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -98,7 +100,6 @@ Public Class ProductMaster_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 CheckProductExist = Me.objGetRemotClassObject.ProductMas_CheckproductExist(Productcode, ProductName)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -112,6 +113,10 @@ Public Class ProductMaster_BLL
                 End If
             Catch obj As Exception
                 ShowMessageError(obj, "Error while checking Product exist")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -125,7 +130,6 @@ Public Class ProductMaster_BLL
                 If Me.CheckBeforeUpdate Then
                     Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                     Update = Me.objGetRemotClassObject.ProductMas_Update(Me.ArrListProductMas, webexception)
-                    Me.objGetRemotClassObject.Dispose()
                 End If
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
@@ -140,6 +144,10 @@ Public Class ProductMaster_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, "Error while updating Product ")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -169,7 +177,6 @@ Public Class ProductMaster_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 CheckProductExist = Me.objGetRemotClassObject.ProductMas_CheckproductExist(Productcode, ProductName, Id)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -182,9 +189,13 @@ Public Class ProductMaster_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The answer from the error dialog goes into a local that is never read, so it
-                ' cannot affect the loop.
+                ' The answer from the error dialog goes into a local that is never read; the
+                ' stored dialog answer is cleared so the loop ends.
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error while checking Product exist")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
