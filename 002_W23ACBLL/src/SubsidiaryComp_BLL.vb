@@ -52,7 +52,6 @@ Public Class SubsidiaryComp_BLL
                 If CINExistCheck(CompId) Then
                     objRmt = New GetRemotClassObject()
                     Insert = objRmt.Subsidiary_Insert(LsubCmp, CompId, webexception)
-                    objRmt.Dispose()
                 Else
                     ' The CIN check's message reaches the caller's object.
                     webexception = cinWebException
@@ -60,7 +59,7 @@ Public Class SubsidiaryComp_BLL
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
-                If msg = DialogResult.Retry Then
+                If msg <> DialogResult.Retry Then
                     msg = ShowMessageExit()
                     If msg = DialogResult.No Then
                         msg = DialogResult.Abort
@@ -72,6 +71,9 @@ Public Class SubsidiaryComp_BLL
                 ' The error dialog's answer is kept in msg. If that dialog returns Retry, both the
                 ' CIN check and the insert run again.
                 msg = ShowMessageError(ex, ERRMSG_DAL_DUPLICATEID_RECORDFOUND)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -106,7 +108,6 @@ Public Class SubsidiaryComp_BLL
 
                 objRmt = New GetRemotClassObject()
                 CheckCINExist = objRmt.Subsidiary_DALC_CINExist(CIN, Id, CompId)
-                objRmt.Dispose()
                 Exit Do
 
             Catch sx As Net.Sockets.SocketException
@@ -120,7 +121,10 @@ Public Class SubsidiaryComp_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_CIN_EXIST)
+                msg = ShowMessageError(sy, ERRMSG_DAL_CIN_EXIST)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -132,11 +136,11 @@ Public Class SubsidiaryComp_BLL
     Public Function FillData(ByVal Compid As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRmt As GetRemotClassObject = Nothing
             Try
                 ' This local objRmt hides the class field, so the field is not changed.
-                Dim objRmt As GetRemotClassObject = New GetRemotClassObject()
+                objRmt = New GetRemotClassObject()
                 ds = objRmt.Subsidiary_DALC_FillData(Compid)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -149,7 +153,9 @@ Public Class SubsidiaryComp_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, ERRMSG_COMMON)
+                msg = ShowMessageError(ex, ERRMSG_COMMON)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
             End Try
         Loop Until msg <> DialogResult.Retry
         Return ds
@@ -161,10 +167,10 @@ Public Class SubsidiaryComp_BLL
     Public Function GetCompList(ByVal Compid As Integer, ByVal id As Integer) As DataSet
         Dim ds As New DataSet
         Do
+            Dim objRemote As GetRemotClassObject = Nothing
             Try
-                Dim objRemote As GetRemotClassObject = New GetRemotClassObject()
+                objRemote = New GetRemotClassObject()
                 ds = objRemote.Subsidiary_DALC_CompList(Compid, id)
-                objRemote.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -177,7 +183,9 @@ Public Class SubsidiaryComp_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, ERRMSG_COMMON)
+                msg = ShowMessageError(ex, ERRMSG_COMMON)
+            Finally
+                If objRemote IsNot Nothing Then objRemote.Dispose()
             End Try
         Loop Until msg <> DialogResult.Retry
         Return ds
@@ -191,7 +199,6 @@ Public Class SubsidiaryComp_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 DeleteRec = objRmt.Subsidiary_DALC_DeleteRec(ID, CompID)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -204,7 +211,10 @@ Public Class SubsidiaryComp_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_REF_DEL)
+                msg = ShowMessageError(sy, ERRMSG_REF_DEL)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
