@@ -32,7 +32,6 @@ Public Class ShareCapitaldetail_BLL
                 ' The arguments are in the order list, CompId, webexception. On an error that ends
                 ' the loop, the result is False.
                 Insert = objSerObj.ShareCapital_Insert(ObjSyncArray, CompId, webexception)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -47,6 +46,10 @@ Public Class ShareCapitaldetail_BLL
 
             Catch ex As Exception
                 ShowMessageError(ex, 1)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
 
@@ -59,12 +62,12 @@ Public Class ShareCapitaldetail_BLL
     Function GetData(ByVal FYear As Integer, ByVal FrmType As String, ByVal Compid As Integer) As Data.DataSet
         Dim ds As New DataSet
         Do
+            ' This local variable shadows the field objSerObj, so the method leaves the field
+            ' untouched.
+            Dim objSerObj As W23ACDALC.GetRemotClassObject = Nothing
             Try
-                ' This local variable shadows the field objSerObj, so the method leaves the field
-                ' untouched.
-                Dim objSerObj As New W23ACDALC.GetRemotClassObject
+                objSerObj = New W23ACDALC.GetRemotClassObject
                 ds = objSerObj.ShareCapital_DALC_GetData(FYear, FrmType, Compid)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -80,6 +83,9 @@ Public Class ShareCapitaldetail_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 37)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
         Return ds
