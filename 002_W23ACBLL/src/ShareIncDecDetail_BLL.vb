@@ -50,7 +50,6 @@ Public Class ShareIncDecDetail_BLL
                 ' The arguments are in the order list, webex, compId. On an error that ends the
                 ' loop, the result is False.
                 Insert = objSerObj.ShareIncreaseDecrease_DALC_Insert(ObjListOfShareIncDec, webex, compId)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -66,6 +65,10 @@ Public Class ShareIncDecDetail_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 1)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -78,11 +81,10 @@ Public Class ShareIncDecDetail_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetDataList = objSerObj.ShareIncreaseDecrease_DALC_GetDataList(compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -94,6 +96,10 @@ Public Class ShareIncDecDetail_BLL
                 ' Non-socket errors are shown and swallowed, so callers must handle a Nothing
                 ' result.
                 ShowMessageError(ex, 14)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
