@@ -53,7 +53,6 @@ Public Class ShareFolioSetting_MBP1_BLL
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 ' The arguments are in the order list, webex, compId.
                 Insert = objSerObj.ShareFolioSetting_MBP1_DALC_Insert(ObjListOfFolioSetting, webex, compId)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -70,6 +69,10 @@ Public Class ShareFolioSetting_MBP1_BLL
             Catch ex As Exception
                 ' The error is shown and not rethrown, and Insert returns False.
                 ShowMessageError(ex, 1)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -82,11 +85,10 @@ Public Class ShareFolioSetting_MBP1_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetDataList = objSerObj.ShareFolioSetting_MBP1_DALC_GetDataList(compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -96,6 +98,10 @@ Public Class ShareFolioSetting_MBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 14)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
@@ -111,11 +117,10 @@ Public Class ShareFolioSetting_MBP1_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 IsExist_ShareFolioSetting = objSerObj.ShareFolioSetting_MBP1_DALC_IsExist_ShareFolioSetting(AuthCapMasId, compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -126,6 +131,10 @@ Public Class ShareFolioSetting_MBP1_BLL
             Catch ex As Exception
                 ' The error is shown to the user and not passed to the caller.
                 ShowMessageError(ex, 8926)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
