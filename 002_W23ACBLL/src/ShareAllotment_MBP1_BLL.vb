@@ -52,12 +52,11 @@ Public Class ShareAllotment_MBP1_BLL
                 ' The whole queue goes in one call. Insert returns False, the Boolean default, if
                 ' no attempt succeeds.
                 Insert = oDALC.ShareAllotment_DALC_Insert(oListEnt, compId, webex)
-                oDALC.Dispose()
                 Exit Do
 
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -66,9 +65,11 @@ Public Class ShareAllotment_MBP1_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is not kept, so the loop only repeats if _msgbox
-                ' already held Retry.
-                ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+                ' The error dialog's answer is kept, so Retry there repeats the insert.
+                _msgbox = ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -80,11 +81,10 @@ Public Class ShareAllotment_MBP1_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 GetDataList = oDALC.ShareAllotment_DALC_GetDataList(compId, webex)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -96,6 +96,9 @@ Public Class ShareAllotment_MBP1_BLL
                 ' Storing the error dialog's answer lets Retry there repeat the query. Other
                 ' answers return the empty DataSet set at the start.
                 _msgbox = ShowMessageError(ex, C_MSG_GET_ACCOUNT & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -105,11 +108,10 @@ Public Class ShareAllotment_MBP1_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 GetDataListPaymentDetail = oDALC.ShareAllotment_DALC_GetDataListPaymentDetail(compId, categoryId, webex)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -119,6 +121,9 @@ Public Class ShareAllotment_MBP1_BLL
                 End If
             Catch ex As Exception
                 _msgbox = ShowMessageError(ex, C_MSG_GET_BUDGET & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -134,11 +139,10 @@ Public Class ShareAllotment_MBP1_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 NewGetDataListPaymentDetail = oDALC.ShareAllotment_DALC_GetdataPaymentdetails(compId, sharecategoryId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -147,7 +151,10 @@ Public Class ShareAllotment_MBP1_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_MSG_GET_ACCOUNT & " ")
+                _msgbox = ShowMessageError(ex, C_MSG_GET_ACCOUNT & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
