@@ -39,7 +39,6 @@ Public Class Reg_MBP_BLL
             Try
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 Insert = objGetRemotClassObject.Insert_Form_MBP(Me.ArrListRegMBP, CompId, webexception)
-                objGetRemotClassObject.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 ' The same instance field as Me.DialogResult, written here without the Me prefix.
@@ -55,6 +54,10 @@ Public Class Reg_MBP_BLL
             Catch ex As Exception
                 ' The error dialog's answer is kept in a local and not used.
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
+                objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -69,7 +72,6 @@ Public Class Reg_MBP_BLL
                 ' DateFrom and DateTO are passed as integers exactly as given, with no check that
                 ' DateFrom is not greater than DateTO.
                 results = Me.objGetRemotClassObject.GetData_Form_MBP(DateFrom, DateTO, compId)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -83,6 +85,10 @@ Public Class Reg_MBP_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
         Return results
@@ -97,7 +103,6 @@ Public Class Reg_MBP_BLL
             Try
                 Me.objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 RecordExit = Me.objGetRemotClassObject.Form_MBP_DALC_Exit(CompId)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch obj As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -111,6 +116,10 @@ Public Class Reg_MBP_BLL
                 End If
             Catch ex As Exception
                 Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error while checking Reg_MBP Record exist")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
 
@@ -124,7 +133,6 @@ Public Class Reg_MBP_BLL
             Try
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 DeleteRec = Me.objGetRemotClassObject.Form_Mbp_DALC_DeleteRec(id, CompID, webexception)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 Me.DialogResult = ShowMessageSrvConn()
@@ -138,6 +146,10 @@ Public Class Reg_MBP_BLL
                 End If
             Catch ex As Exception
                 Dim ds As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotDelete)
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
@@ -151,7 +163,6 @@ Public Class Reg_MBP_BLL
             Try
                 objGetRemotClassObject = New W23ACDALC.GetRemotClassObject
                 DeleteRecEx = Me.objGetRemotClassObject.Form_Mbp_DALC_DeleteRecEx(AlistId, CompID, webexception)
-                Me.objGetRemotClassObject.Dispose()
                 Exit Do
             Catch ex As System.Net.Sockets.SocketException
                 ' Yes leads to the exit prompt, where No ends the loop and any other answer exits
@@ -167,6 +178,10 @@ Public Class Reg_MBP_BLL
                 End If
             Catch ex As Exception
                 Dim ds As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error While Deleting Form Mbp")
+                Me.DialogResult = System.Windows.Forms.DialogResult.None
+            Finally
+                If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
+                Me.objGetRemotClassObject = Nothing
             End Try
         Loop While Me.DialogResult = Windows.Forms.DialogResult.Retry
     End Function
