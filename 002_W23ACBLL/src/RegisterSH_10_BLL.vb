@@ -9,8 +9,8 @@ Imports BrasatiaException.BrasatiaException
 ''' list, check and delete them for one company. Callers fill the public Data_From_SH_10 object,
 ''' call AddFrom_SH10 to move it into the private queue, and repeat; Insert then sends the whole
 ''' queue in one remote call. Every remote method runs the same loop. It creates a fresh service
-''' object on each attempt and leaves on success. On a SocketException it shows a connection dialog
-''' and then an exit question, and answering No to exiting repeats the call.
+''' object on each attempt and leaves on success. On a SocketException it shows a connection dialog,
+''' where Retry repeats the call; any other answer leads to an exit question, where No repeats it.
 ''' </summary>
 Public Class RegisterSH_10_BLL
     Inherits bll_UtilFunction
@@ -44,13 +44,11 @@ Public Class RegisterSH_10_BLL
                 ' The remote result is converted with CInt. If no attempt succeeds, the function
                 ' keeps the Integer default, 0.
                 Insert = CInt(oDALC.Insert_Form_SH10(_myRecArr, CompId, webexception))
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                ' Only a Retry answer leads to the exit question. Any other answer stays in
-                ' _msgbox and ends the loop without a result.
-                If _msgbox = DialogResult.Retry Then
+                ' A Retry answer repeats the call. Any other answer leads to the exit question.
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     ' No to exiting is turned back into Retry, so the Loop While repeats the
                     ' remote call with a new service object.
@@ -61,10 +59,11 @@ Public Class RegisterSH_10_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The dialog result is not stored here. Whether the loop repeats depends on the
-                ' value the shared _msgbox field already holds, for example Retry left by an
-                ' earlier connection failure on this instance.
-                ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+                ' The error dialog's answer is stored, so a Retry from it repeats the insert.
+                _msgbox = ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
 
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
@@ -83,11 +82,10 @@ Public Class RegisterSH_10_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 GetData_Form_SH10 = oDALC.GetData_Form_SH10(DateFrom, DateTO, compId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -96,7 +94,10 @@ Public Class RegisterSH_10_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_MSG_GET_BUDGET & " ")
+                _msgbox = ShowMessageError(ex, C_MSG_GET_BUDGET & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
 
@@ -111,11 +112,10 @@ Public Class RegisterSH_10_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 DeleteRec = oDALC.Form_SH10_DALC_DeleteRec(id, CompID, webexception)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -124,9 +124,12 @@ Public Class RegisterSH_10_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' Unlike Insert, the error dialog's answer is kept, so a Retry from it repeats the
+                ' As in Insert, the error dialog's answer is kept, so a Retry from it repeats the
                 ' delete. Other answers end the loop and return the Boolean default, False.
                 _msgbox = ShowMessageError(ex, C_MSG_DELETE_ITEM & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -136,11 +139,10 @@ Public Class RegisterSH_10_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 DeleteRecEx = oDALC.Form_SH10_DALC_DeleteRecEX(AlistId, CompID, webexception)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -150,6 +152,9 @@ Public Class RegisterSH_10_BLL
                 End If
             Catch ex As Exception
                 _msgbox = ShowMessageError(ex, C_MSG_DELETE_ITEM & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -160,11 +165,10 @@ Public Class RegisterSH_10_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 RecordExist = oDALC.Form_SH10_DALC_Exist(CompId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -173,7 +177,10 @@ Public Class RegisterSH_10_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_EXIST_RECORD & " ")
+                _msgbox = ShowMessageError(ex, C_EXIST_RECORD & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
 
