@@ -16,8 +16,8 @@ Public Class ShareAppMas_BLL
     Dim result As DialogResult
     Dim objecxeption As BrasatiaException.BrasatiaException
     ''' <summary>
-    ''' A new proxy is created for every attempt and is disposed only after the remote call returns
-    ''' normally.
+    ''' A new proxy is created for every attempt and is disposed when the attempt ends, whether or
+    ''' not the remote call returns normally.
     ''' </summary>
     Dim objSerObj As W23ACDALC.GetRemotClassObject
     ''' <summary>
@@ -64,7 +64,6 @@ Public Class ShareAppMas_BLL
                 ' The whole queue goes to the service in one call, with the arguments in the order
                 ' list, webex, compId.
                 Insert = objSerObj.ShareAppMaster_DALC_Insert(ObjListOfAcc, webex, compId)
-                objSerObj.Dispose()
                 ' On success the loop ends here, whatever value result holds.
                 Exit Do
             Catch ex As Net.Sockets.SocketException
@@ -85,6 +84,10 @@ Public Class ShareAppMas_BLL
                 ' Any other exception is shown to the user and not rethrown. If the loop ends
                 ' here, Insert returns False, the default for its Boolean result.
                 ShowMessageError(ex, 1)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -98,11 +101,10 @@ Public Class ShareAppMas_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetDatalist = objSerObj.ShareAppMaster_DALC_GetDataList(compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -114,6 +116,10 @@ Public Class ShareAppMas_BLL
                 ' Non-socket errors are reported and swallowed, so callers must expect a Nothing
                 ' result.
                 ShowMessageError(ex, 157)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
@@ -128,11 +134,10 @@ Public Class ShareAppMas_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetDataListByMasterId = objSerObj.ShareAppMaster_DALC_GetDataListByMasterId(prmmstrId, compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -142,6 +147,10 @@ Public Class ShareAppMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 8759)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
@@ -156,11 +165,10 @@ Public Class ShareAppMas_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetDataListByAmtdue = objSerObj.ShareAppMaster_DALC_GetDataListByamtdue(prmmstrId, compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -170,6 +178,10 @@ Public Class ShareAppMas_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 8790)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
@@ -183,11 +195,10 @@ Public Class ShareAppMas_BLL
                 IsData = False
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 IsData = objSerObj.ShareAppMaster_DALC_Isdata(compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -198,6 +209,10 @@ Public Class ShareAppMas_BLL
             Catch ex As Exception
                 ' The error is shown and not rethrown, and IsData then reports False.
                 ShowMessageError(ex, 157)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
