@@ -74,7 +74,6 @@ Public Class ShareBoardMeeting_MBP1_BLL
                 ' The arguments here are in the order list, compId, webex, unlike the other Insert
                 ' methods in this module.
                 Insert = objSerObj.ShareBoardMeeting_DALC_Insert(ObjListOfBank, compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
@@ -91,6 +90,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
             Catch ex As Exception
                 ' The error is shown and not rethrown, and Insert then returns False.
                 ShowMessageError(ex, 1)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -104,11 +107,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 GetMaxAllotmentNo = objSerObj.ShareAllotment_DALC_GetMaxallotmentNo(compId, cateId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -118,7 +120,11 @@ Public Class ShareBoardMeeting_MBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 8829)
+                result = Windows.Forms.DialogResult.None
 
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -131,11 +137,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 ds = objSerObj.ShareBoardMeeting_DALC_GetDataList(compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -145,6 +150,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 14)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
 
@@ -164,11 +173,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
                 Dim isExist As Boolean = False
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 isExist = objSerObj.ShareBoardMeeting_DALC_IsDataExist(compId, webex)
-                objSerObj.Dispose()
                 Return isExist
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -178,6 +186,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
                 End If
             Catch ex As Exception
                 ShowMessageError(ex, 8864)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
         Loop While result = Windows.Forms.DialogResult.Retry
     End Function
@@ -191,11 +203,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
             Try
                 objSerObj = New W23ACDALC.GetRemotClassObject
                 deletedataAllotment = objSerObj.ShareAllotment_DALC_DeleteAllotMent(cateId, compId, webex)
-                objSerObj.Dispose()
                 Exit Do
             Catch ex As Net.Sockets.SocketException
                 result = ShowMessageSrvConn()
-                If result = Windows.Forms.DialogResult.Retry Then
+                If result <> Windows.Forms.DialogResult.Retry Then
                     result = ShowMessageExit()
                     If result = Windows.Forms.DialogResult.No Then
                         result = Windows.Forms.DialogResult.Retry
@@ -206,6 +217,10 @@ Public Class ShareBoardMeeting_MBP1_BLL
             Catch ex As Exception
                 ' The error is reported and not rethrown.
                 ShowMessageError(ex, 8887)
+                result = Windows.Forms.DialogResult.None
+            Finally
+                If objSerObj IsNot Nothing Then objSerObj.Dispose()
+                objSerObj = Nothing
             End Try
 
         Loop While result = Windows.Forms.DialogResult.Retry
