@@ -8,7 +8,7 @@ Imports BrasatiaException.BrasatiaException
 ''' list, check and delete them for a company. Entries are filled through the public
 ''' Data_From_register object and moved into a private queue by AddFrom_Reg, which Insert later
 ''' sends in one call. Each remote method loops: it creates a new service object and leaves on
-''' success. On a SocketException it asks whether to retry and then whether to exit, and it repeats
+''' success. On a SocketException it asks whether to retry, else whether to exit, and it repeats
 ''' the call while the shared _msgbox field holds Retry. Other exceptions are shown with a message
 ''' prefix from the base class.
 ''' </summary>
@@ -50,13 +50,12 @@ Public Class Rgister_BLL
                 ' CInt converts the service result. When every attempt fails, the function returns
                 ' 0, the Integer default.
                 Insert = CInt(oDALC.Insert_Form_reg(_myRecArr, CompId, webexception))
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                ' Retry from the connection dialog leads to the exit question. Any other answer is
-                ' left in _msgbox and ends the loop.
-                If _msgbox = DialogResult.Retry Then
+                ' Retry from the connection dialog repeats the call. Any other answer leads to the
+                ' exit question.
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     ' Declining to exit becomes Retry, so the loop creates a new service object
                     ' and calls again.
@@ -69,9 +68,11 @@ Public Class Rgister_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The error dialog's answer is discarded, so the loop repeats only if _msgbox was
-                ' already Retry.
-                Me.ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+                ' The error dialog's answer is stored, so choosing Retry in it repeats the insert.
+                _msgbox = Me.ShowMessageError(ex, C_MSG_ERR_NEW & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
 
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
@@ -89,11 +90,10 @@ Public Class Rgister_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 GetData_Form_reg = oDALC.GetData_Form_reg(compId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -102,7 +102,10 @@ Public Class Rgister_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_MSG_GET_LAST_TIME_EXPENCE & " ")
+                _msgbox = ShowMessageError(ex, C_MSG_GET_LAST_TIME_EXPENCE & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
 
@@ -118,11 +121,10 @@ Public Class Rgister_BLL
             Try
                 oDALC = New W23ACDALC.GetRemotClassObject
                 GetData_Form_main = oDALC.GetData_Form_Main(Id, compId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -131,7 +133,10 @@ Public Class Rgister_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_MSG_GET_LAST_TIME_EXPENCE & " ")
+                _msgbox = ShowMessageError(ex, C_MSG_GET_LAST_TIME_EXPENCE & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
 
@@ -146,11 +151,10 @@ Public Class Rgister_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 RecordExit = oDALC.Form_Reg_DALC_Exit(CompId)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -159,7 +163,10 @@ Public Class Rgister_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, C_EXIST_RECORD & " ")
+                _msgbox = ShowMessageError(ex, C_EXIST_RECORD & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
 
@@ -175,11 +182,10 @@ Public Class Rgister_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 DeleteRec = oDALC.Form_Reg_DALC_DeleteRec(id, CompID, webexception)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -191,6 +197,9 @@ Public Class Rgister_BLL
                 ' Here the error dialog's answer is stored, so choosing Retry in it repeats the
                 ' delete. Otherwise the loop ends and False is returned.
                 _msgbox = ShowMessageError(ex, C_MSG_DELETE_ITEM & " ")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
@@ -204,11 +213,10 @@ Public Class Rgister_BLL
             Try
                 oDALC = New GetRemotClassObject()
                 DeleteRecEx = oDALC.Form_Reg_DALC_DeleteRecEx(AlistId, CompID, webexception)
-                oDALC.Dispose()
                 Exit Do
             Catch e As SocketException
                 _msgbox = ShowMessageSrvConn()
-                If _msgbox = DialogResult.Retry Then
+                If _msgbox <> DialogResult.Retry Then
                     _msgbox = ShowMessageExit()
                     If _msgbox = Windows.Forms.DialogResult.No Then
                         _msgbox = Windows.Forms.DialogResult.Retry
@@ -218,6 +226,9 @@ Public Class Rgister_BLL
                 End If
             Catch ex As Exception
                 _msgbox = ShowMessageError(ex, "Delete item SH9")
+            Finally
+                If oDALC IsNot Nothing Then oDALC.Dispose()
+                oDALC = Nothing
             End Try
         Loop While _msgbox = Windows.Forms.DialogResult.Retry
     End Function
