@@ -71,7 +71,6 @@ Public Class TarnsAddintional_BLL
                 ' webex is passed by reference, so whatever the data layer assigns to it reaches
                 ' the caller.
                 Insert = objRemot.TransAdditionl_DALC_Insert(alist_ParentShareTrans, webex, compId)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 ' Answers other than Retry or Ignore skip both branches. RES then fails the loop
@@ -95,6 +94,9 @@ Public Class TarnsAddintional_BLL
                 ' element, and the loop ends.
                 ShowMessageError(ex, ResourceHandler.e.Element(1))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
@@ -108,7 +110,6 @@ Public Class TarnsAddintional_BLL
             Try
                 objRemot = New GetRemotClassObject
                 Getformdata = objRemot.GetFormdataadd(compId)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 RES = ShowMessageSrvConn()
@@ -125,6 +126,9 @@ Public Class TarnsAddintional_BLL
             Catch ex As Exception
                 Call ShowMessageError(ex, ResourceHandler.e.Element(9330))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
@@ -141,7 +145,6 @@ Public Class TarnsAddintional_BLL
 
                 objRemot = New GetRemotClassObject
                 GetReportdata = objRemot.Trns_GetReportData(MemId, catId, compId, webex)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 RES = ShowMessageSrvConn()
@@ -158,6 +161,9 @@ Public Class TarnsAddintional_BLL
             Catch ex As Exception
                 Call ShowMessageError(ex, ResourceHandler.e.Element(9353))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
@@ -172,7 +178,6 @@ Public Class TarnsAddintional_BLL
 
                 objRemot = New GetRemotClassObject
                 GetReportFinal = objRemot.Trns_GetReportFinal(MemId, ApplicantMasterId, catId, compId, webex)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 RES = ShowMessageSrvConn()
@@ -189,6 +194,9 @@ Public Class TarnsAddintional_BLL
             Catch ex As Exception
                 Call ShowMessageError(ex, ResourceHandler.e.Element(9380))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
@@ -204,7 +212,6 @@ Public Class TarnsAddintional_BLL
             Try
                 objRemot = New GetRemotClassObject
                 GetDataFinalNonMemberreport = objRemot.Trns_GetDataFinalNonMemberreport(MemId, ApplicantMasterId, catId, compId, webex)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 RES = ShowMessageSrvConn()
@@ -221,6 +228,9 @@ Public Class TarnsAddintional_BLL
             Catch ex As Exception
                 Call ShowMessageError(ex, ResourceHandler.e.Element(9380))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
@@ -236,7 +246,6 @@ Public Class TarnsAddintional_BLL
             Try
                 objRemot = New GetRemotClassObject
                 Deletedataadd = objRemot.Deletedataadd(cateid, CompID, webexception)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 RES = ShowMessageSrvConn()
@@ -253,6 +262,9 @@ Public Class TarnsAddintional_BLL
             Catch ex As Exception
                 ShowMessageError(ex, ResourceHandler.e.Element(9409))
                 Exit Do
+            Finally
+                If objRemot IsNot Nothing Then objRemot.Dispose()
+                objRemot = Nothing
             End Try
 
         Loop While RES = DialogResult.Retry
