@@ -12,7 +12,7 @@ Public Class ShareLedgerFolio_BLL
     Private WebTexception As BrasatiaException.BrasatiaException
     ''' <summary>
     ''' Each data-service method creates a new GetRemotClassObject here, makes one call and disposes
-    ''' it after a successful call, so no connection is held between calls.
+    ''' it whether or not the call succeeds, so no connection is held between calls.
     ''' </summary>
     Dim objRmt As GetRemotClassObject
     ''' <summary>
@@ -67,7 +67,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 Insert = objRmt.ShareLedgerFolio_DALC_Insert(LobjPChild, webex, compId)
-                objRmt.Dispose()
                 ' Exit Do skips the loop test, so a successful call ends the method even if msg
                 ' still holds Retry from an earlier failure.
                 Exit Do
@@ -85,9 +84,12 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ' Any other failure only shows an error message. msg is not assigned here, so
-                ' whether the loop runs again depends on the value msg already holds.
-                ShowMessageError(sy, ERRMSG_DAL_DATAACCESS_FAILED)
+                ' Any other failure shows an error message. Its answer is stored in msg, so Retry
+                ' there runs the call again.
+                msg = ShowMessageError(sy, ERRMSG_DAL_DATAACCESS_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -101,7 +103,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetDataList = objRmt.ShareLedgerFolio_DALC_GetDataList(compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -114,7 +115,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -128,7 +132,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 ReturncurrId = objRmt.ShareLedgerFolio_DALC_ReturncurrId(compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -141,7 +144,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -156,7 +162,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetDataListTransname = objRmt.ShareLedgerFolio_DALC_GetDataListTranname(compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -169,7 +174,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_DUPLICATEID_RECORDFOUND)
+                msg = ShowMessageError(sy, ERRMSG_DAL_DUPLICATEID_RECORDFOUND)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -184,7 +192,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetDataListsplist = objRmt.ShareLedgerFolio_DALC_GetDataListsplist(compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -197,7 +204,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_DUPLICATEID_RECORDFOUND)
+                msg = ShowMessageError(sy, ERRMSG_DAL_DUPLICATEID_RECORDFOUND)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -214,7 +224,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 IsExistShareFolio = objRmt.ShareLedgerFolio_DALC_IsExistShareFolio(prmSAllotId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -227,7 +236,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_DATEXCEED_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_DATEXCEED_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
@@ -242,7 +254,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetMaxDistinctiveNo_FromSLFolio = objRmt.ShareLedgerFolio_DALC_GetMaxDistinctiveNo_FromSLFolio(prmAuthcapialMasterId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -255,7 +266,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -269,7 +283,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 ShareLedgerAllotmentNo = objRmt.ShareLedgerAllotmentNo(prmAuthcapialMasterId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -282,7 +295,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_ROLLBACKTRANS_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_ROLLBACKTRANS_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -296,7 +312,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetMaxCertificNo_FromSLFolio = objRmt.ShareLedgerFolio_DALC_GetMaxCertificNo_FromSLFolio(prmAuthcapialMasterId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -309,7 +324,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -323,7 +341,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetMaxCertificNo_FromSLFolioTransfer = objRmt.ShareLedgerFolio_DALC_GetMaxCertificNo_FromSLFolioTransfer(prmAuthcapialMasterId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -336,7 +353,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -352,7 +372,6 @@ Public Class ShareLedgerFolio_BLL
             Try
                 objRmt = New GetRemotClassObject()
                 GetMaxFolioNoNo_FromSLFolio = objRmt.ShareLedgerFolio_DALC_GetMaxFolioNoNo_FromSLFolio(prmAuthcapialMasterId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
             Catch sx As Net.Sockets.SocketException
                 msg = ShowMessageSrvConn()
@@ -365,7 +384,10 @@ Public Class ShareLedgerFolio_BLL
                     End If
                 End If
             Catch sy As Exception
-                ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+                msg = ShowMessageError(sy, ERRMSG_DAL_RETNOVALUE_FAILED)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
 
@@ -381,7 +403,6 @@ Public Class ShareLedgerFolio_BLL
 
                 objRmt = New GetRemotClassObject()
                 deletedatafolio = objRmt.ShareLedgerFolio_DALC_Deletedata(cateId, compId, webex)
-                objRmt.Dispose()
                 Exit Do
 
             Catch sx As Net.Sockets.SocketException
@@ -399,6 +420,9 @@ Public Class ShareLedgerFolio_BLL
                 ' the delete is attempted again; any other answer ends the loop and the method
                 ' returns False.
                 msg = ShowMessageError(sy, ERRMSG_DAL_RECORD_NOTFOUND)
+            Finally
+                If objRmt IsNot Nothing Then objRmt.Dispose()
+                objRmt = Nothing
             End Try
         Loop Until msg <> DialogResult.Retry
     End Function
