@@ -61,10 +61,9 @@ Public Class Transfershare_BLL
     ''' </summary>
     Public Function Insert(ByRef webex As BrasatiaException.BrasatiaException, ByVal compId As Integer) As Boolean
         ' When a SocketException occurs, the server-connection prompt appears. A Retry answer
-        ' leads to an exit prompt, where Cancel sets the answer back to Retry so the loop tries
-        ' again. Any other answer at the exit prompt calls ExitApplication. Any first answer other
-        ' than Retry ends the loop. Other exceptions loop again only when ShowMessageError returns
-        ' Retry.
+        ' tries again. Any other answer leads to an exit prompt, where Cancel sets the answer back
+        ' to Retry so the loop tries again. Any other answer at the exit prompt calls
+        ' ExitApplication. Other exceptions loop again only when ShowMessageError returns Retry.
         Do
             Try
                 obj_DALC = New GetRemotClassObject
@@ -77,7 +76,7 @@ Public Class Transfershare_BLL
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
                 If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -104,11 +103,10 @@ Public Class Transfershare_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 Getformdata = obj_DALC.GetFormdata(compId)
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -117,9 +115,11 @@ Public Class Transfershare_BLL
                     End If
                 End If
             Catch ex As Exception
-                ' The answer from ShowMessageError is not stored here. The loop condition
-                ' therefore uses msgresult as a socket failure or an earlier call left it.
-                ShowMessageError(ex, 9330)
+                ' The answer from ShowMessageError is stored, so Retry there repeats the call.
+                msgresult = ShowMessageError(ex, 9330)
+            Finally
+                If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -132,11 +132,10 @@ Public Class Transfershare_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 GetformdataTassfer = obj_DALC.GetFormdataTrasssfer(compId)
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -145,7 +144,10 @@ Public Class Transfershare_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 9330)
+                msgresult = ShowMessageError(ex, 9330)
+            Finally
+                If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -159,11 +161,10 @@ Public Class Transfershare_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 GetformdataReport = obj_DALC.GetFormdatareport(authId, MemberId, disfrom, disto, compId)
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -172,7 +173,10 @@ Public Class Transfershare_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 9792)
+                msgresult = ShowMessageError(ex, 9792)
+            Finally
+                If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -184,11 +188,10 @@ Public Class Transfershare_BLL
             Try
                 obj_DALC = New GetRemotClassObject
                 GetformdataTrnsferReport = obj_DALC.GetFormdatatrnsferreport(authId, compId)
-                obj_DALC.Dispose()
                 Exit Function
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -197,7 +200,10 @@ Public Class Transfershare_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 9827)
+                msgresult = ShowMessageError(ex, 9827)
+            Finally
+                If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
+                obj_DALC = Nothing
             End Try
         Loop While msgresult = Windows.Forms.DialogResult.Retry
     End Function
@@ -215,7 +221,7 @@ Public Class Transfershare_BLL
             Catch exsock As SocketException
                 msgresult = ShowMessageSrvConn()
                 If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
-                If msgresult = DialogResult.Retry Then
+                If msgresult <> DialogResult.Retry Then
                     msgresult = ShowMessageExit()
                     If msgresult = Windows.Forms.DialogResult.Cancel Then
                         msgresult = DialogResult.Retry
@@ -224,7 +230,7 @@ Public Class Transfershare_BLL
                     End If
                 End If
             Catch ex As Exception
-                ShowMessageError(ex, 9876)
+                msgresult = ShowMessageError(ex, 9876)
             End Try
             If Not IsNothing(obj_DALC) Then obj_DALC.Dispose()
         Loop While msgresult = Windows.Forms.DialogResult.Retry
