@@ -20,7 +20,7 @@ Public Class DesignationMaster
     Dim ArrDesiglist As New ArrayList
     ''' <summary>
     ''' The remote data-access object. The write and check methods create a new one on every attempt
-    ''' and dispose it after a successful call.
+    ''' and dispose it when the attempt ends.
     ''' </summary>
     Dim Designationlist As W23ACDALC.GetRemotClassObject
     Dim err As BrasatiaException.BrasatiaException
