@@ -27,7 +27,6 @@ Public Class Token_BLL
                 ' webexception is passed by reference, so anything the data layer assigns to it is
                 ' visible to the caller after this method returns.
                 insertUnistime = objRemot.Token_DALC_insertUnistime(utime, webexception)
-                objRemot.Dispose()
                 Exit Do
             Catch oSoc As System.Net.Sockets.SocketException
                 ' The answer decides the path. Retry repeats the call, Ignore leads to the exit
@@ -54,7 +53,11 @@ Public Class Token_BLL
                 ' not retried, so the result stays 0.
                 ShowMessageError(ex, ResourceHandler.e.Element(9440))
                 Exit Do
-
+            Finally
+                If objRemot IsNot Nothing Then
+                    objRemot.Dispose()
+                    objRemot = Nothing
+                End If
             End Try
         Loop While RES = DialogResult.Retry
     End Function
