@@ -64,11 +64,18 @@ Public Class Form1
             End If
         Catch exc As Exception
 
+            Try
+                If Wb IsNot Nothing Then Wb.Close(False)
+            Catch ex As Exception
+            End Try
+
             ' Nested Try swallows any error from Quit, including when exl was never created.
             Try
                 exl.Quit()
             Catch ex As Exception
             End Try
+            Wb = Nothing
+            exl = Nothing
 
             MessageBox.Show(exc.Message)
         End Try
