@@ -6,7 +6,7 @@ Imports System.data.OleDb
 ''' Holds one authorised-capital row for a share class and lays it out for the shared base as
 ''' sixteen numbered columns, 0 to 15. For the base's current Position, CurrObjVal, GetObjName and
 ''' CurrObjOleDataType answer for the same column, so position 7 yields the Nomvaluepershr value,
-''' the name "Nomvaluepershr" and OleDbType.Single. The four remaining overrides supply the table,
+''' the name "Nomvaluepershr" and OleDbType.Double. The four remaining overrides supply the table,
 ''' key, removal marker and deletion-column name. DelFlag and DeleteRow hold no position, so neither
 ''' is among the reported column values.
 ''' </summary>
@@ -352,12 +352,12 @@ Imports System.data.OleDb
                 Return OleDb.OleDbType.VarWChar
             Case 6
                 ' NoofShare, Nomvaluepershr and totalamount are Double properties described here
-                ' as Single, a four-byte float.
-                Return OleDb.OleDbType.Single
+                ' as Double, an eight-byte float.
+                Return OleDb.OleDbType.Double
             Case 7
-                Return OleDb.OleDbType.Single
+                Return OleDb.OleDbType.Double
             Case 8
-                Return OleDb.OleDbType.Single
+                Return OleDb.OleDbType.Double
             Case 9
                 Return OleDb.OleDbType.Integer
             Case 10
