@@ -102,9 +102,9 @@ Public Class FootNotes
             Case 6
                 Return OleDbType.Single
             Case 7
-                Return OleDbType.Single
+                Return OleDbType.Double
             Case 8
-                Return OleDbType.Single
+                Return OleDbType.Double
             Case 9
                 Return OleDbType.LongVarWChar
             Case 10
@@ -629,8 +629,8 @@ End Class
 
 ''' <summary>
 ''' GenXML23ACA record of product turnover with twelve columns at positions 0 to 11. Its two
-''' turnover amounts, at positions 3 and 6, are the only columns in this file reported as
-''' OleDbType.Double, which matches their Double properties.
+''' turnover amounts, at positions 3 and 6, are reported as OleDbType.Double, which matches
+''' their Double properties.
 ''' </summary>
 <Serializable()>
 Public Class GenXML23ACA
