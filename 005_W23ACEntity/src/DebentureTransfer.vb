@@ -414,7 +414,7 @@ Public Class DebentureTransfer
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overrides Function CurrObjOleDataType() As OleDbType
-        ' Only positions 0, 1 and 16 to 18 return BigInt; positions 2 to 15 are all VarChar,
+        ' Only positions 0 and 1 return BigInt and 16 to 18 return Double; positions 2 to 15 are all VarChar,
         ' including Numofshare and Amount. An unmatched position returns the enum default,
         ' OleDbType.Empty.
         Select Case Me.Position
@@ -451,11 +451,11 @@ Public Class DebentureTransfer
             Case 15
                 Return OleDbType.VarChar
             Case 16
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             Case 17
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             Case 18
-                Return OleDbType.BigInt
+                Return OleDbType.Double
         End Select
     End Function
     ''' <summary>
