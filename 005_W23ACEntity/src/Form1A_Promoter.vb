@@ -275,15 +275,15 @@ Public Class Form1A_Promoter : Inherits Entity_BaseClass
             Case 12
                 Return OleDb.OleDbType.VarChar
             Case 13
-                Return OleDb.OleDbType.VarChar
+                Return OleDb.OleDbType.Double
             Case 14
-                Return OleDb.OleDbType.VarChar
+                Return OleDb.OleDbType.Double
             Case 15
-                Return OleDb.OleDbType.VarChar
+                Return OleDb.OleDbType.Double
             Case 16
-                Return OleDb.OleDbType.VarChar
+                Return OleDb.OleDbType.Double
             Case 17
-                Return OleDb.OleDbType.VarChar
+                Return OleDb.OleDbType.Double
         End Select
     End Function
 
