@@ -1114,7 +1114,7 @@ Public Class Form2_Cash : Inherits Entity_BaseClass
 
     ''' <summary>
     ''' Gives the OLE DB type for the current slot, paired with CurrObjVal at the same Pvt_Position.
-    ''' Slots 0, 1, 3, 4 and 81 to 85 report Numeric, and all others report VarChar. A position
+    ''' Slots 0, 1, 3 and 81 to 85 report Numeric, and all others report VarChar. A position
     ''' outside 0 to 85 matches no Case, so the function returns the enum's default value of zero,
     ''' which is OleDbType.Empty.
     ''' </summary>
@@ -1126,7 +1126,7 @@ Public Class Form2_Cash : Inherits Entity_BaseClass
             Case 1 : Return OleDb.OleDbType.Numeric
             Case 2 : Return OleDb.OleDbType.VarChar
             Case 3 : Return OleDb.OleDbType.Numeric
-            Case 4 : Return OleDb.OleDbType.Numeric
+            Case 4 : Return OleDb.OleDbType.VarChar
             Case 5 : Return OleDb.OleDbType.VarChar
             Case 6 : Return OleDb.OleDbType.VarChar
             Case 7 : Return OleDb.OleDbType.VarChar
