@@ -313,11 +313,11 @@
             Case 13
                 Return System.Data.OleDb.OleDbType.VarWChar
             Case 14
-                Return System.Data.OleDb.OleDbType.VarWChar
+                Return System.Data.OleDb.OleDbType.Double
             Case 15
-                Return System.Data.OleDb.OleDbType.VarWChar
+                Return System.Data.OleDb.OleDbType.Double
             Case 16
-                Return System.Data.OleDb.OleDbType.VarWChar
+                Return System.Data.OleDb.OleDbType.Double
             Case 17
                 Return System.Data.OleDb.OleDbType.Double
             Case 18
