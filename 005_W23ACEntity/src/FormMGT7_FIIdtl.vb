@@ -128,7 +128,7 @@ Public Class FormMGT7_FIIdtl
         Select Case Position
 
             Case 0
-                Return OleDb.OleDbType.Integer
+                Return OleDb.OleDbType.BigInt
             Case 1
                 Return OleDb.OleDbType.VarChar
             Case 2
