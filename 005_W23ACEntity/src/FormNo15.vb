@@ -159,11 +159,11 @@ Public Class FormNo15
             Case 7
                 Return OleDbType.VarWChar
             Case 8
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             Case 9
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             Case 10
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             ' Position 11 or higher, or a negative one, falls through to Nothing, which this
             ' OleDbType function turns into OleDbType.Empty.
             Case Else
