@@ -71,7 +71,7 @@ Public Class Form_AOC4
     End Function
 
     ''' <summary>
-    ''' Types for the same eleven positions; positions 0, 1 and 8 to 10 report BigInt, the rest
+    ''' Types for the same eleven positions; positions 0, 1, 4 and 8 to 10 report BigInt, the rest
     ''' VarWChar.
     ''' </summary>
     Public Overrides Function CurrObjOleDataType() As OleDb.OleDbType
@@ -85,7 +85,7 @@ Public Class Form_AOC4
             Case 3
                 Return OleDbType.VarWChar
             Case 4
-                Return OleDbType.VarWChar
+                Return OleDbType.BigInt
             Case 5
                 Return OleDbType.VarWChar
             Case 6
