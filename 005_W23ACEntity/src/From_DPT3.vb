@@ -169,8 +169,8 @@ Select Case Pvt_Position
 
     ''' <summary>
     ''' Maps positions to W23ACEntityUtility.Utility_Data.OleDataType members. Position 0 is count,
-    ''' positions 1 to 6 are Str and positions 7 to 9 are Dbl, and a change to any field's position
-    ''' has to be repeated here.
+    ''' positions 1 and 3 to 6 are Str and positions 2 and 7 to 9 are Dbl, and a change to any
+    ''' field's position has to be repeated here.
     ''' </summary>
     Public Overrides Function CurrObjOleDataType() As OleDb.OleDbType
 Select Case Pvt_Position
@@ -179,7 +179,7 @@ Select Case Pvt_Position
             Case 1
                 Return W23ACEntityUtility.Utility_Data.OleDataType.Str
             Case 2
-                Return W23ACEntityUtility.Utility_Data.OleDataType.Str
+                Return W23ACEntityUtility.Utility_Data.OleDataType.Dbl
             Case 3
                 Return W23ACEntityUtility.Utility_Data.OleDataType.Str
             Case 4
