@@ -29,10 +29,10 @@ Public Class Login_Entity
     Dim mdl_DelFlag As Integer = 0
     Dim mdl_UserType As Integer = 0
     ''' <summary>
-    ''' Unlike the other string fields, this one starts with a fixed non-empty value, so a new
-    ''' Login_Entity reports that value at position 8 unless Admin_Pwd is set first.
+    ''' Like the other string fields, this one starts empty, so a new
+    ''' Login_Entity reports an empty value at position 8 unless Admin_Pwd is set first.
     ''' </summary>
-    Dim mdl_Admin_Pwd As String = "W21A_Security"
+    Dim mdl_Admin_Pwd As String = ""
 
     ''' <summary>
     ''' FlagC1 to FlagC5 fill columns 9 to 13 as VarChar, after Admin_Pwd at column 8.
