@@ -228,7 +228,7 @@ Public Class TagData
     Public Overrides Function CurrObjOleDataType() As OleDbType
         Select Case Pvt_Position
             Case 0
-                Return OleDbType.VarChar
+                Return OleDbType.[Integer]
             Case 1
                 Return OleDbType.VarChar
             Case 2
