@@ -251,7 +251,7 @@ Public Class ADT1_AuditorDetails
             Case 3
                 Return OleDbType.DBTimeStamp
             Case 4
-                Return OleDbType.DBTimeStamp
+                Return OleDbType.BigInt
             Case 5
                 Return OleDbType.Currency
             Case 6
@@ -528,7 +528,7 @@ Public Class AudTenureDetaisADT1
             Case 5
                 Return OleDbType.Currency
             Case 6
-                Return OleDbType.BigInt
+                Return OleDbType.Double
             Case 7
                 Return OleDbType.BigInt
             Case 8
