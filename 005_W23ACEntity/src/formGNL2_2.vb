@@ -177,7 +177,7 @@ Public Class FormGNL2_2
     ''' </summary>
     Public Overrides Function CurrObjOleDataType() As System.Data.OleDb.OleDbType
         Select Case Pvt_Position
-            Case 0 : Return Data.OleDb.OleDbType.VarWChar
+            Case 0 : Return Data.OleDb.OleDbType.BigInt
             Case 1 : Return Data.OleDb.OleDbType.VarWChar
             Case 2 : Return Data.OleDb.OleDbType.VarWChar
             Case 3 : Return Data.OleDb.OleDbType.VarWChar
