@@ -111,8 +111,8 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
     End Sub
 
     ''' <summary>
-    ''' Applies the same rules as SetValues_1 to the second group's boxes, gated on the second
-    ''' group's checkbox.
+    ''' Applies the SetValues_1 rules to the second group's boxes, except that a blank nominal total
+    ''' clears the per-security nominal. Gated on the second group's checkbox.
     ''' </summary>
     Private Sub SetValues_2()
         If chk_2_Othr_than_cash_Security.Checked = True Then
@@ -133,9 +133,9 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
                 txt_Total_Nominal_2.Text = ""
             End If
 
-            ' A blank per-security nominal clears the nominal total.
-            If txt_Nominal_Per_Security_2.Text.Trim = "" Then
-                txt_Total_Nominal_2.Text = ""
+            ' A blank nominal total clears the per-security nominal.
+            If txt_Total_Nominal_2.Text.Trim = "" Then
+                txt_Nominal_Per_Security_2.Text = ""
             End If
 
             If txt_No_of_Securities_2.Text = "0" Then
@@ -218,8 +218,8 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
                 txt_Total_Nominal_3.Text = ""
             End If
 
-            If txt_Nominal_Per_Security_3.Text.Trim = "" Then
-                txt_Total_Nominal_3.Text = ""
+            If txt_Total_Nominal_3.Text.Trim = "" Then
+                txt_Nominal_Per_Security_3.Text = ""
             End If
 
             If txt_No_of_Securities_3.Text = "0" Then
@@ -375,7 +375,9 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
     ''' not the key now being pressed.
     ''' </summary>
     Private Sub txt_Name_of_investigation_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txt_Name_of_investigation.KeyDown
+        Dim intCaret As Integer = txt_Name_of_investigation.SelectionStart
         txt_Name_of_investigation.Text = txt_Name_of_investigation.Text.ToUpper()
+        txt_Name_of_investigation.SelectionStart = intCaret
     End Sub
 
     ''' <summary>
@@ -396,9 +398,9 @@ Partial Class frm_Form2_SecuritiesAllottedForOtherThanCash
                 e.Handled = False
             End If
         Else
-            ' Once text exists, only codes 32 to 90 pass, which covers space, digits, punctuation
-            ' and capitals. Example: lowercase "a" (97) is refused here.
-            If Asc(e.KeyChar) > 31 And Asc(e.KeyChar) < 91 Then
+            ' Once text exists, only control keys and codes 32 to 90 pass, which covers space,
+            ' digits, punctuation and capitals. Example: lowercase "a" (97) is refused here.
+            If Asc(e.KeyChar) < 91 Then
                 e.Handled = False
             Else
                 e.Handled = True
