@@ -237,10 +237,9 @@ Public Class frm_ExcelOptions
                     ' Single quotes are doubled so the sheet name stays inside the Select filter
                     ' literal; a sheet named A'B becomes SheetNme='A''B'.
                     For Each dr In ds_district.Tables("general_Form18_Column").Select(" SheetNme='" & Replace(frmcol, "'", "''") & "'")
-                        ' Pads the question to 200 characters and its code to 50, so a
-                        ' 12-character question carries 188 trailing spaces into cmb.Text and then
-                        ' into the cell.
-                        Dim srl As Integer = cmb.Items.Add(Convert.ToString(dr.Item("Sss_Ques")).PadRight(200))
+                        ' Pads the code to 50 characters; the question is added as is, so no
+                        ' trailing spaces reach cmb.Text or the cell.
+                        Dim srl As Integer = cmb.Items.Add(Convert.ToString(dr.Item("Sss_Ques")))
                         Dim dt_id As Integer = cmb.ItemData1.Add(Convert.ToString(dr.Item("Sss_It_Cde")).PadRight(50))
                     Next
                 End If
@@ -252,28 +251,34 @@ Public Class frm_ExcelOptions
 #Region "events"
     Private Sub frm_General_ExcelOptions_Load(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Save.Click
         Dim Return_Cell As String = ""
+        Dim picked_Text As String = cmb.Text
+        Dim close_Form As Boolean = False
 
         ' Each spreadsheet instance is checked separately, so when both are open the same text
         ' goes into both active cells.
         If Not XCelApp.xlsApp Is Nothing Then
-            XCelApp.xlsApp.AxSpreadsheet1.ActiveCell.Value = cmb.Text
+            XCelApp.xlsApp.AxSpreadsheet1.ActiveCell.Value = picked_Text
             Return_Cell = ClsGen.SplitCellData(XCelApp.xlsApp.AxSpreadsheet1.ActiveCell.Value)
 
-            ' Me.Close does not leave the method, so the list refill below and the second
-            ' spreadsheet block still run after the form is asked to close.
+            ' The form is closed only after both spreadsheet blocks have run.
             If Return_Cell.Length > 0 Then
-                Me.Close()
+                close_Form = True
+            Else
+                Call fill_TextBox_cmb_script(Get_Cell_Sheet_Name(Return_Cell), Return_Cell)
             End If
-            Call fill_TextBox_cmb_script(Get_Cell_Sheet_Name(Return_Cell), Return_Cell)
         End If
 
         If Not XCelApp.xlsApp_Before Is Nothing Then
-            XCelApp.xlsApp_Before.AxSpreadsheet1.ActiveCell.Value = cmb.Text
+            XCelApp.xlsApp_Before.AxSpreadsheet1.ActiveCell.Value = picked_Text
             Return_Cell = ClsGen.SplitCellData(XCelApp.xlsApp_Before.AxSpreadsheet1.ActiveCell.Value)
 
             If Return_Cell.Length > 0 Then
-                Me.Close()
+                close_Form = True
             End If
+        End If
+
+        If close_Form Then
+            Me.Close()
         End If
     End Sub
 #End Region
