@@ -136,7 +136,7 @@ Namespace Global.A
         ''' always get the same hash code, as dictionaries and hash sets require.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             ' Multiplying before each addition weights every field by its position. Swapping the
             ' first and middle names therefore generally changes the hash, even though the same
             ' two values are present.
@@ -165,7 +165,7 @@ Namespace Global.A
                 Result += Me._id.GetHashCode()
             End If
 
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
 
         End Function
@@ -382,7 +382,7 @@ Namespace Global.A
         ''' multiplies by 23 before adding its own hash.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             Result = Result * 23
             If Me._fname IsNot Nothing Then
                 Result += Me._fname.GetHashCode()
@@ -414,7 +414,7 @@ Namespace Global.A
                 Result += Me._id.GetHashCode()
             End If
 
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
         End Function
 
@@ -596,7 +596,7 @@ Namespace Global.A
         ''' name with hash h and the other two fields Nothing gives (391 + h) × 23 × 23.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             Result = Result * 23
             If Me.ename IsNot Nothing Then
                 Result += Me.ename.GetHashCode()
@@ -613,7 +613,7 @@ Namespace Global.A
                 Result += Me._isfirstmeeting.GetHashCode()
             End If
 
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
 
         End Function
@@ -780,7 +780,7 @@ Namespace Global.A
         ''' multiplications.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             Result = Result * 23
             If Me.ename IsNot Nothing Then
                 Result += Me.ename.GetHashCode()
@@ -804,7 +804,7 @@ Namespace Global.A
             If Me._isnotentitled IsNot Nothing Then
                 Result += Me._isnotentitled.GetHashCode()
             End If
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
 
         End Function
@@ -939,7 +939,7 @@ Namespace Global.A
         ''' 1) × 23 + 3 = 9019.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             Result = Result * 23
             If Me._id3rd IsNot Nothing Then
                 Result += Me._id3rd.GetHashCode()
@@ -948,7 +948,7 @@ Namespace Global.A
             If Me._id1st IsNot Nothing Then
                 Result += Me._id1st.GetHashCode()
             End If
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
 
         End Function
@@ -1112,7 +1112,7 @@ Namespace Global.A
         ''' multiplied the fewest times. Equal tuples still always produce equal hashes.
         ''' </summary>
         Public Overrides Function GetHashCode() As Integer
-            Dim Result As Integer = 17
+            Dim Result As Long = 17
             Result = Result * 23
             If Me.ename IsNot Nothing Then
                 Result += Me.ename.GetHashCode()
@@ -1138,7 +1138,7 @@ Namespace Global.A
             If Me._chairman IsNot Nothing Then
                 Result += Me._chairman.GetHashCode()
             End If
-            Return Result
+            Return CInt(((Result + 2147483648L) And &HFFFFFFFFL) - 2147483648L)
 
 
         End Function
