@@ -219,11 +219,11 @@ Public Class AddProductGroup
         ElseIf Me.txt_PName.Text.Trim.Length = 0 Then
             Dim dialogresult As DialogResult
             dialogresult = MessageBox.Show(("You have Not Entered Product Group Name."), UserImForm.UserApplicationInfo.getApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Me.txt_Pcode.Focus()
+            Me.txt_PName.Focus()
         ElseIf Me.cmb_Catgry.SelectedIndex = 0 Then
             Dim dialogresult As DialogResult
             dialogresult = MessageBox.Show(("You have Not Select Product Catagory."), UserImForm.UserApplicationInfo.getApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Me.txt_Pcode.Focus()
+            Me.cmb_Catgry.Focus()
         Else
             Valid = True
         End If
