@@ -160,14 +160,14 @@ Public Class Additionaldetails
 
                DtTable = New DataTable
 
-               ' CopyToDataTable produces detached copies, so renaming designations and adding
-               ' rows below never alters datass itself.
-               DtTable = datass.Tables("DirectorDesignation").Select("RowNo = '0'", "DirectorMasterId").CopyToDataTable
-               DtTable2 = datass.Tables("DirectorDesignation").Select("RowNo <> '0'", "DirectorMasterId").CopyToDataTable
+               ' ToTable produces detached copies (empty when no row matches), so renaming
+               ' designations and adding rows below never alters datass itself.
+               DtTable = New DataView(datass.Tables("DirectorDesignation"), "RowNo = '0'", "DirectorMasterId", DataViewRowState.CurrentRows).ToTable
+               DtTable2 = New DataView(datass.Tables("DirectorDesignation"), "RowNo <> '0'", "DirectorMasterId", DataViewRowState.CurrentRows).ToTable
 
                For Each DtRow As DataRow In DtTable.Rows
                   ' Only RowNo 0 rows with an AvgCount above zero are carried over into DtTable2,
-                  ' and the new row copies just the three name columns.
+                  ' and the new row copies the three name columns, the designation and the id.
                   If DtRow("AvgCount") > 0 Then
                      dr = DtTable2.NewRow
 
@@ -183,6 +183,8 @@ Public Class Additionaldetails
                      dr("First_Name") = DtRow("First_Name")
                      dr("Mid_Name") = DtRow("Mid_Name")
                      dr("Last_Name") = DtRow("Last_Name")
+                     dr("Designation") = DtRow("Designation")
+                     dr("DirectorMasterId") = DtRow("DirectorMasterId")
 
                      DtTable2.Rows.Add(dr)
 
@@ -284,6 +286,7 @@ Public Class Additionaldetails
       ' 9 date of appointment, 10 hidden Id.
       Dim Countr As Integer = 0
       For Countr = 0 To gdv_additionaldetails.Rows.Count - 1
+         If gdv_additionaldetails.Rows(Countr).IsNewRow Then Continue For
          objformaddition.DataAdd.FlagN3 = selYear
          ' The combo text is turned back into a director Id by matching the full name plus its
          ' bracketed suffix.
@@ -394,7 +397,8 @@ Public Class Additionaldetails
                   grrow.Cells(0).Value = True
                   grrow.Cells(4).Value = CheckNull(dr(0)("WethAttendAGM"), "String")
                   grrow.Cells(5).Value = CheckNull(dr(0)("FlagC1"), "String")
-                  grrow.Cells(6).Value = CheckNull(dr(0)("Id"), "String")
+                  ' The row keeps its current-year Id.
+                  grrow.Cells(6).Value = CheckNull(grrow.Cells(6).Value, "String")
                End If
             End If
          End If
@@ -576,6 +580,12 @@ Public Class Additionaldetails
                End If
             Catch ex As Exception
                CurrentRowIndex = -1
+               If frmwait IsNot Nothing Then
+                  frmwait.Close()
+                  frmwait.Dispose()
+                  frmwait = Nothing
+               End If
+               MessageBox.Show(ex.Message, clsXBRL.MESSAGEBOX_CAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
          End If
@@ -592,13 +602,14 @@ Public Class Additionaldetails
       Try
          ' DoWork runs on a worker thread, so this branch is the one normally taken, and LoadData
          ' runs on the UI thread while the worker waits. Any exception from LoadData ends up in
-         ' the empty Catch.
+         ' the Catch, which reports it.
          If Me.InvokeRequired Then
             Dim obj As Object = Me.Invoke(New AsyncMethodCaller(AddressOf LoadData))
          Else
             Dim ar As IAsyncResult = Me.BeginInvoke(New AsyncMethodCaller(AddressOf LoadData))
          End If
       Catch ex As Exception
+         MessageBox.Show(ex.Message, clsXBRL.MESSAGEBOX_CAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
       End Try
    End Sub
 
@@ -652,7 +663,7 @@ Public Class Additionaldetails
                      If Not datass.Tables("DirectorDesignation") Is Nothing Then
                         ' Looks up the chosen director's AvgCount in the column 0 Tag hashtable
                         ' and fetches the designation that getDirectornameByID returns for it.
-                        Me.gdv_additionaldetails.Rows(e.RowIndex).Cells(1).Value = getDirectornameByID(CInt(Val(htEnum(Me.gdv_additionaldetails.Rows(e.RowIndex).Cells(0).Value))))
+                        Me.gdv_additionaldetails.Rows(e.RowIndex).Cells(8).Value = getDirectornameByID(CInt(Val(htEnum(Me.gdv_additionaldetails.Rows(e.RowIndex).Cells(0).Value))))
                      End If
                   End If
                End If
@@ -684,7 +695,7 @@ Public Class Additionaldetails
          ' Date checks sit inside Try blocks whose exceptions are ignored, so a check that throws
          ' lets the row pass.
          Try
-            If (CheckNull(gdv_additionaldetails.Rows(i).Cells(7).Value, "String") > 0) IsNot Nothing Then
+            If toStr(gdv_additionaldetails.Rows(i).Cells(7).Value).Trim.Length > 0 Then
                If Not IsValidDate(CheckNull(gdv_additionaldetails.Rows(i).Cells(7).Value, "String")) Then
                   Dim blnFocus As Boolean = gdv_additionaldetails.Focus()
                   Dim result As System.Windows.Forms.DialogResult = MessageBox.Show("Please enter valid date in row " & (i + 1), clsXBRL.MESSAGEBOX_CAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -694,7 +705,7 @@ Public Class Additionaldetails
          Catch ex As Exception
          End Try
          Try
-            If (CheckNull(gdv_additionaldetails.Rows(i).Cells(9).Value, "String") > 0) IsNot Nothing Then
+            If toStr(gdv_additionaldetails.Rows(i).Cells(9).Value).Trim.Length > 0 Then
                If Not IsValidDate(CheckNull(gdv_additionaldetails.Rows(i).Cells(9).Value, "String")) Then
                   Dim blnFocus As Boolean = gdv_additionaldetails.Focus()
                   Dim result As System.Windows.Forms.DialogResult = MessageBox.Show("Please enter valid date in row " & (i + 1), clsXBRL.MESSAGEBOX_CAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
