@@ -78,7 +78,7 @@ Partial Class AuditorCmmentdetail
         Me.btn_Save.Font = New System.Drawing.Font("Cambria", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_Save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Save.Location = New System.Drawing.Point(0, 0)
+        Me.btn_Save.Location = New System.Drawing.Point(288, 32)
         Me.btn_Save.Name = "btn_Save"
         Me.btn_Save.Size = New System.Drawing.Size(64, 24)
         Me.btn_Save.TabIndex = 2
