@@ -202,6 +202,7 @@ Public Class ClsImportMGT7
         frmWait = New frm_wait
         frmWait.Show()
         Application.DoEvents()
+        Try
         LoadMasterData()
         xmlSource = XmlPath
         ' Only the first CompanyIdentificationNumber element is used. A document without one
@@ -235,6 +236,7 @@ Public Class ClsImportMGT7
                             ' and empties.
                             Dim isError As Boolean = ImportDirectors()
                             LoadDirectorList()
+                            LoadDirectorIds()
                             ImportStockExchanges()
                             ' Optional sections are imported only when their gate says they exist.
                             ' CategoryPref and ExistDetails must read as positive numbers, and
@@ -291,10 +293,29 @@ Public Class ClsImportMGT7
                 End If
             End If
         End If
+        Finally
         ' Dispose follows Close on the paths that closed the form. On the other paths it is the
         ' only call that removes the form.
         frmWait.Dispose()
         Application.DoEvents()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Maps each DIN in htAddedDirectors that has a row in dsDirectors to the key GetDirectorId
+    ''' compares against that row.
+    ''' </summary>
+    Private Sub LoadDirectorIds()
+        If dsDirectors IsNot Nothing AndAlso dsDirectors.Tables("tbl_Director") IsNot Nothing Then
+            For Each directorRow As DataRow In dsDirectors.Tables("tbl_Director").Rows
+                Dim rowDin As String = ea.vxv(directorRow("DIN"), dv.vqe.zsw)
+                Dim rowPan As String = ea.vxv(directorRow("PanNo"), dv.vqe.zsw)
+                For Each dinKey As String In htAddedDirectors.Keys
+                    If (rowDin = dinKey Or rowPan = dinKey) And htDirectorIds.Contains(dinKey) = False Then
+                        htDirectorIds.Add(dinKey, ea.vxz(rowDin, rowPan, ea.vxv(directorRow("full_Name"), dv.vqe.zsw)))
+                    End If
+                Next
+            Next
+        End If
     End Sub
     ''' <summary>
     ''' Interactive entry point. It asks for a file, loads the temporary copy and runs the same
@@ -331,6 +352,7 @@ Public Class ClsImportMGT7
                             If CreateCompany(errMsg) = True Then
                                 ImportDirectors()
                                 LoadDirectorList()
+                                LoadDirectorIds()
                                 ImportStockExchanges()
                                 If Val(GetTagValue("CategoryPref")) > 0 Then
                                     ImportPrincipalBusiness()
@@ -876,7 +898,9 @@ Public Class ClsImportMGT7
                     ' LoadRocMaster must have run. An unknown code stores empty text.
                     companyBll.Data_CompanyMaster.FlagC8 = GetRocName(details.ROCCode.Trim)
                     'Storing LastAgmDate
-                    companyBll.Data_CompanyMaster.FlagN15 = CDbl(GetTagValueWithoutPlus("LastAgmDate"))
+                    Dim lastAgmDate As Double = 0
+                    Double.TryParse(GetTagValueWithoutPlus("LastAgmDate"), lastAgmDate)
+                    companyBll.Data_CompanyMaster.FlagN15 = lastAgmDate
                     ' The subsidiary count is taken again here. A positive count gives FlagN5
                     ' dv.aavc.aaam, otherwise dv.aavc.aaan, and the count itself is stored as
                     ' SubsdiaryTotNo.
@@ -1116,7 +1140,7 @@ Public Class ClsImportMGT7
                     mgt7Bll.DataDebentureTransfer.FlagN1 = fYear
                     mgt7Bll.AddDebentureTransfer()
                 Next
-                mgt7Bll.Insert(exceptionObj, dy.vvs)
+                mgt7Bll.Insert(exceptionObj, companyId)
             End If
         End If
     End Sub
@@ -1719,7 +1743,7 @@ Public Class ClsImportMGT7
     ''' <summary>
     ''' Fills the caller's dirMaster from a registry lookup when DirCode is an 8-character code
     ''' accepted by eb.vyt; otherwise DirCode is stored as the PAN. A found signatory supplies
-    ''' names, designation, PAN, dates, father's name and address. A second director entry is then
+    ''' names, designation, PAN, dates, father's name and address. Otherwise the director entry is
     ''' built by splitting DinPan as SaveDirector does. dirMaster must already exist and is set to
     ''' Nothing only after a successful Insert.
     ''' </summary>
@@ -1776,13 +1800,12 @@ Public Class ClsImportMGT7
                 dirMaster.Data_DirectMaster.PAN = DirCode
             End If
             ' isPrefilled is an Object holding a Boolean, and this test converts it back. It
-            ' becomes True only when a signatory was found.
-            If isPrefilled Then
+            ' becomes True only when a signatory was found, whose names and designation are kept.
+            If Not CBool(isPrefilled) Then
 
                 Dim part As String = ""
                 Dim index As Integer = 0
-                ' DinPan is split exactly as in SaveDirector. The names it sets overwrite those
-                ' taken from the signatory.
+                ' DinPan is split exactly as in SaveDirector.
                 Dim names() As String = DinPan.Split(New Char() {" "c})
                 If names.Length = 5 Then
                     For index = 0 To names.Length - 1 Step 1
@@ -1836,8 +1859,6 @@ Public Class ClsImportMGT7
                         End If
                     Next
                 End If
-                ' The designation looked up from Desinationnmq replaces the signatory's
-                ' designation before the second AddDirectorList call.
                 dirMaster.Data_DirectMaster.DesignationID = ea.aazp(GetDesignationId(Desinationnmq))
                 dirMaster.AddDirectorList()
             End If
