@@ -122,6 +122,7 @@ Public Class ClsImportMultiXMLFormAoc4
 
                 frm.SendOption(files)
                 frm.ShowDialog()
+                frm.Dispose()
                 frm = Nothing
 
         End If
