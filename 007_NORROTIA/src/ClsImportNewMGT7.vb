@@ -132,7 +132,7 @@ Public Class ClsImportNewMGT7
     ''' </summary>
     Private address As Hashtable = New Hashtable
     ''' <summary>
-    ''' Cessation dates with hyphens removed. Get_Kmp_Data adds one entry per PAN and keeps the
+    ''' Cessation dates with hyphens removed. Get_Kmp_Data adds one entry per director name and keeps the
     ''' first date seen. Get_Remuneration removes each entry it attaches to a row, then writes
     ''' cessation-only rows for keys still left that are also keys of address.
     ''' </summary>
@@ -1030,7 +1030,7 @@ Public Class ClsImportNewMGT7
                         If xmlnode("CMBA_MainProdServCode") IsNot Nothing Then
                             GenBLL.data_Tbl_princpalBuss.Fyear = getYear
                             If xmlnode("CMBA_MainProdServCode") IsNot Nothing Then
-                                GenBLL.data_Tbl_princpalBuss.MainActivityCode = UtilHelper.Safe(xmlnode("CMBA_MainProdServCodeLI").InnerText)
+                                GenBLL.data_Tbl_princpalBuss.MainActivityCode = UtilHelper.Safe(xmlnode("CMBA_MainProdServCode").InnerText)
                             End If
                             If xmlnode("CMBA_MainProdServCodeLI") IsNot Nothing Then
                                 GenBLL.data_Tbl_princpalBuss.DescpritionCode = UtilHelper.Safe(xmlnode("").InnerText)
@@ -1101,18 +1101,18 @@ Public Class ClsImportNewMGT7
                     End If
 
                     If xmlnode("FreeShareCompleteName2") IsNot Nothing Then
-                        _mgt7.DataDebentureTransfer.TransfereeFName = UtilHelper.Safe(xmlnode("FreeShareCompleteName2").InnerText)
+                        _mgt7.DataDebentureTransfer.TransfereeLName = UtilHelper.Safe(xmlnode("FreeShareCompleteName2").InnerText)
                     End If
                     If xmlnode("FirstName2") IsNot Nothing Then
-                        _mgt7.DataDebentureTransfer.TransfereeMName = UtilHelper.Safe(xmlnode("FirstName2").InnerText)
+                        _mgt7.DataDebentureTransfer.TransfereeFName = UtilHelper.Safe(xmlnode("FirstName2").InnerText)
                     End If
                     If xmlnode("MiddleName2") IsNot Nothing Then
-                        _mgt7.DataDebentureTransfer.TransfereeLName = UtilHelper.Safe(xmlnode("MiddleName2").InnerText)
+                        _mgt7.DataDebentureTransfer.TransfereeMName = UtilHelper.Safe(xmlnode("MiddleName2").InnerText)
                     End If
                     _mgt7.DataDebentureTransfer.FlagN1 = getYear
                     _mgt7.AddDebentureTransfer()
                 Next
-                Dim flg As Boolean = _mgt7.Insert(WebTExp, CommanFunction.FY)
+                Dim flg As Boolean = _mgt7.Insert(WebTExp, companyId)
             End If
         End If
     End Sub
@@ -1268,10 +1268,10 @@ Public Class ClsImportNewMGT7
                         objFormMgtAdditional.AddDataFormKMP()
                         If xmlnode("") IsNot Nothing Then
                             If UtilHelper.Safe(xmlnode("").InnerText).Trim.Length > 0 Then
-                                ' Keeps only the first cessation date per PAN; a second entry for
-                                ' the same PAN would otherwise make Hashtable.Add throw.
-                                If Not ceasedir.Contains(dinPan) Then
-                                    ceasedir.Add(dinPan, UtilHelper.Safe(xmlnode("").InnerText).Trim.Replace("-", ""))
+                                ' Keeps only the first cessation date per director name; a second
+                                ' entry for the same name would otherwise make Hashtable.Add throw.
+                                If Not ceasedir.Contains(CStr(Htabledid(dinPan))) Then
+                                    ceasedir.Add(CStr(Htabledid(dinPan)), UtilHelper.Safe(xmlnode("").InnerText).Trim.Replace("-", ""))
                                 End If
                             End If
                         End If
@@ -1304,9 +1304,9 @@ Public Class ClsImportNewMGT7
                     If address.Contains(dirName) Then
                         objFormMgtAdditional.DataAdd.FlagN3 = getYear
                         If xmlnode("IndicFullName") IsNot Nothing Then
-                            ' The value stored in address for this name is passed on to
-                            ' GetDirectorId to obtain directorId.
-                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(CStr(address(dirName)))
+                            ' The director name is passed on to GetDirectorId to obtain
+                            ' directorId.
+                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(dirName)
                         End If
                         If xmlnode("") IsNot Nothing Then
                             objFormMgtAdditional.DataAdd.grossSalery = UtilHelper.NullToValue(xmlnode("").InnerText, "")
@@ -1341,7 +1341,7 @@ Public Class ClsImportNewMGT7
                     If address.Contains(dirName) Then
                         objFormMgtAdditional.DataAdd.FlagN3 = getYear
                         If xmlnode1("IndicFullName") IsNot Nothing Then
-                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(CStr(address(dirName)))
+                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(dirName)
                         End If
                         If xmlnode1("") IsNot Nothing Then
                             objFormMgtAdditional.DataAdd.grossSalery = UtilHelper.NullToValue(xmlnode1("").InnerText, "")
@@ -1376,7 +1376,7 @@ Public Class ClsImportNewMGT7
                     If address.Contains(dirName) Then
                         objFormMgtAdditional.DataAdd.FlagN3 = getYear
                         If xmlnode2("IndicFullName") IsNot Nothing Then
-                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(CStr(address(dirName)))
+                            objFormMgtAdditional.DataAdd.directorId = GetDirectorId(dirName)
                         End If
                         If xmlnode2("") IsNot Nothing Then
                             objFormMgtAdditional.DataAdd.grossSalery = UtilHelper.NullToValue(xmlnode2("").InnerText, "")
@@ -1410,7 +1410,7 @@ Public Class ClsImportNewMGT7
             For Each keyName In ceasedir.Keys
                 If address.Contains(keyName) Then
                     objFormMgtAdditional.DataAdd.FlagN3 = getYear
-                    objFormMgtAdditional.DataAdd.directorId = GetDirectorId(CStr(address(keyName)))
+                    objFormMgtAdditional.DataAdd.directorId = GetDirectorId(keyName)
                     objFormMgtAdditional.DataAdd.naturechange = ""
                     objFormMgtAdditional.DataAdd.dateofcess = ceasedir(keyName)
                     objFormMgtAdditional.AddDataFormAddtional()
@@ -1748,7 +1748,7 @@ Public Class ClsImportNewMGT7
     ''' and a 10-character one as PAN; other lengths set neither. The name is split on single
     ''' spaces. One word is the first name; two are first and last; three are first, middle and
     ''' last; four or more keep the first and last words and join the rest as the middle name.
-    ''' Exceptions are swallowed, so a failed insert leaves no trace.
+    ''' Exceptions are swallowed; a failed insert removes the PAN from Htabledid.
     ''' </summary>
     Private Sub Directordetail(ByVal dinPan As String, ByVal dirName As String, ByVal designation As String)
         Dim u As Integer
@@ -1821,9 +1821,11 @@ Public Class ClsImportNewMGT7
             ' creates a new one for each person anyway.
             If ObjDirectorMaster.Insert(companyId, WebTExp) Then
                 ObjDirectorMaster = Nothing
+            Else
+                Htabledid.Remove(dinPan)
             End If
         Catch ex As Exception
-
+            Htabledid.Remove(dinPan)
         End Try
     End Sub
 
