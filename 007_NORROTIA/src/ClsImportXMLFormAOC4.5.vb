@@ -313,7 +313,7 @@ Partial Public Class ClsImportXMLFormAoc4
                                         objAoc4Bll.Data_frmAoc4Ex.Duration = Doc2000(nodeItem1("ns-etr:FrmAOC-4-1-Duration-1").InnerText, "")
                                     End If
 
-                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1") Is Nothing Then
+                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1") Is Nothing AndAlso nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1").InnerText.Trim() <> "" Then
                                         ' CDate parses the text with the current culture's date
                                         ' rules and throws on text it cannot read as a date.
                                         ' DateToNumber then stores the result as a number.
@@ -324,7 +324,7 @@ Partial Public Class ClsImportXMLFormAoc4
                                         objAoc4Bll.Data_frmAoc4Ex.Amountpaid = Doc2000(nodeItem1("ns-etr:FrmAOC-4-1-AmountoftheContract-1").InnerText, "")
                                     End If
 
-                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Forthespecificperiod-1") Is Nothing Then
+                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Forthespecificperiod-1") Is Nothing AndAlso nodeItem1("ns-etr:FrmAOC-4-1-Forthespecificperiod-1").InnerText.Trim() <> "" Then
                                         objAoc4Bll.Data_frmAoc4Ex.specialdate = UtilHelper.DateToNumber(CDate(Doc2000(nodeItem1("ns-etr:FrmAOC-4-1-Forthespecificperiod-1").InnerText, "")))
                                     End If
 
@@ -384,7 +384,7 @@ Partial Public Class ClsImportXMLFormAoc4
                                         objAoc4Bll.Data_frmAoc4Ex1.Duration = Doc2000(nodeItem1("ns-etr:FrmAOC-4-1-Duration-1").InnerText, "")
                                     End If
 
-                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1") Is Nothing Then
+                                    If Not nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1") Is Nothing AndAlso nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1").InnerText.Trim() <> "" Then
                                         objAoc4Bll.Data_frmAoc4Ex1.DateApprobal = UtilHelper.DateToNumber(CDate(Doc2000(nodeItem1("ns-etr:FrmAOC-4-1-Dateofapproval-1").InnerText, "")))
                                     End If
 
