@@ -47,7 +47,7 @@ Partial Public Class ClsImportXMLFormAoc4
                 ElseIf castDecimalIcewil(dtr("TagInnerText")).ToUpper().Trim() = "NO" Then
                     bllFinancialParameter.Data_FinancialParameter.Value = 0
                 Else
-                    mLL_GeneralInfo.Data_GeneralInfo.Data = CStr(0)
+                    bllFinancialParameter.Data_FinancialParameter.Value = 0
                 End If
             Else
 
