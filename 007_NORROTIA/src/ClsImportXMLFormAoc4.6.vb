@@ -223,7 +223,7 @@ Partial Public Class ClsImportXMLFormAoc4
                     Catch ex As Exception
                     End Try
 
-                    splitName = True
+                    splitName = False
 
                     ' The three father-name parts are joined with spaces and the outer ends
                     ' trimmed; empty middle parts still leave double spaces inside.
@@ -255,8 +255,8 @@ Partial Public Class ClsImportXMLFormAoc4
 
             End If
 
-            ' splitName is still True here, so the first, middle and last names and the
-            ' designation taken from the prefill are overwritten by the split of directorName.
+            ' splitName is False after a successful prefill, so the prefilled names and
+            ' designation are kept; otherwise they come from the split of directorName.
             If splitName Then
                 Dim middlePart As String = ""
                 Dim partIndex As Integer
@@ -461,8 +461,8 @@ Partial Public Class ClsImportXMLFormAoc4
     End Sub
     ''' <summary>
     ''' Runs abew first, so directors exist before aabs maps each DIN to a DirectorMasterID. It then
-    ''' records one Type 1 signing date per director entry. The index is raised before the first
-    ''' read, so it starts at suffix 1, while abew's director pass starts at suffix 0.
+    ''' records one Type 1 signing date per director entry. The index starts at suffix 0, as in
+    ''' abew's director pass.
     ''' </summary>
     Private Sub aaci()
         Dim isAdded As Boolean = abew()
@@ -473,8 +473,6 @@ Partial Public Class ClsImportXMLFormAoc4
         Dim din As String
         Dim index As Integer = 0
         Do
-            index = index + 1
-
             din = aabu(Tag_Sec_Director_DIN_1 & CStr(index))
 
             If din IsNot Nothing And din <> "" Then
@@ -487,15 +485,17 @@ Partial Public Class ClsImportXMLFormAoc4
                 aabh.AddSigningDate()
             End If
 
+            index = index + 1
+
         Loop While din IsNot Nothing And din <> ""
 
         ' Every date gathered in the loop is written in one Insert after the loop.
         Dim isInserted As Boolean = aabh.Insert(_LocalTmpCompId, aaaz)
     End Sub
     ''' <summary>
-    ''' Records Type 2 signing dates for the fill-detail entries, beginning at suffix 1. It uses the
-    ''' same aabs DIN-to-id lookup as aaci, so those directors must already be stored; nothing in
-    ''' this method calls abew.
+    ''' Records Type 2 signing dates for the fill-detail entries, beginning at suffix 0 as abew's
+    ''' fill-details pass does. It uses the same aabs DIN-to-id lookup as aaci, so those directors
+    ''' must already be stored; nothing in this method calls abew.
     ''' </summary>
     Private Sub aacj()
         aabh = New GeneralInfo_BLL
@@ -504,8 +504,6 @@ Partial Public Class ClsImportXMLFormAoc4
         Dim index As Integer = 0
 
         Do
-            index = index + 1
-
             din = aabu(Tag_Sec_FillDetails_DIN_1 & CStr(index))
 
             If (din IsNot Nothing And din <> "") Then
@@ -515,6 +513,8 @@ Partial Public Class ClsImportXMLFormAoc4
                 aabh.Data_SignigDate.Type = 2
                 aabh.AddSigningDate()
             End If
+
+            index = index + 1
 
         Loop While din IsNot Nothing And din <> ""
 
