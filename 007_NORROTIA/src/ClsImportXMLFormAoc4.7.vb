@@ -184,8 +184,11 @@ Partial Public Class ClsImportXMLFormAoc4
                     End If
 
                     ' That same text is converted with DateToYYYYMMDD and then DateToNumber; this
-                    ' runs for every child node, after the software fields are set.
-                    bll.Data_audApproAudSoftware.DateOpnEcn1 = WebUtilCS.DateUtil.DateToNumber(WebUtilCS.DateUtil.DateToYYYYMMDD(CStr(ReplaceCharIllegalXML(node.ChildNodes(0).Item("FormatAppropirateness").InnerText, "String"))))
+                    ' runs for every child node whose first child has that element, after the
+                    ' software fields are set.
+                    If node.ChildNodes(0).Item("FormatAppropirateness") IsNot Nothing Then
+                        bll.Data_audApproAudSoftware.DateOpnEcn1 = WebUtilCS.DateUtil.DateToNumber(WebUtilCS.DateUtil.DateToYYYYMMDD(CStr(ReplaceCharIllegalXML(node.ChildNodes(0).Item("FormatAppropirateness").InnerText, "String"))))
+                    End If
                     bll.Data_audApproAudSoftware.AudApp_ID = 0
                     bll.AddAudApproAudSoftware()
                 Next
@@ -196,7 +199,7 @@ Partial Public Class ClsImportXMLFormAoc4
                 getSRN("")
 
                 ' For each child that has a capacity element, auditor rows whose AuditorName
-                ' equals that text are looked up. AddAudSRN runs once per child after the inner
+                ' equals that text are looked up. AddAudSRN runs once per matched child after the inner
                 ' loop, so when several rows match, the values set for the last match are the ones
                 ' in place when it is queued.
                 bllGeneralInfo = New GeneralInfo_BLL
@@ -207,12 +210,14 @@ Partial Public Class ClsImportXMLFormAoc4
                             ' ParameterPK is passed through ReplaceCharIllegalXML with "Integer"
                             ' before CInt converts it to the auditor master id.
                             bllGeneralInfo.data_AudSRN.AuditorMasId = CInt(ReplaceCharIllegalXML(nodeSRN("id").ToString(), "Integer"))
-                            If node.Item("AuditorCapacityTypeOpinionExpression") IsNot Nothing Then
+                            If node.Item("AuditorNameText") IsNot Nothing Then
                                 bllGeneralInfo.data_AudSRN.SRN = ReplaceCharIllegalXML(node.Item("AuditorNameText").InnerText, "String")
                             End If
                             bllGeneralInfo.data_AudSRN.FlagN1 = flag
                         Next
-                        bllGeneralInfo.AddAudSRN()
+                        If rowsAuditor.Length > 0 Then
+                            bllGeneralInfo.AddAudSRN()
+                        End If
                     End If
                 Next
 
@@ -254,10 +259,10 @@ Partial Public Class ClsImportXMLFormAoc4
                     Dim countSRO As Integer = 0
                     For Each n As XmlNode In listDataAOC2(0).ChildNodes
                         If Not n.Item("DetailsSROName") Is Nothing Then
-                            ' The child n only decides whether Data is assigned; the value itself
-                            ' comes from getValue with the tag name, not from n. The row is queued
+                            ' The child n decides whether Data is assigned, and the value itself
+                            ' comes from that element of n. The row is queued
                             ' whether or not the element exists.
-                            bllGeneralInfo.Data_GeneralInfo.Data = getValue("DetailsSROName")
+                            bllGeneralInfo.Data_GeneralInfo.Data = n.Item("DetailsSROName").InnerText
                         End If
                         bllGeneralInfo.Data_GeneralInfo.Fyear = flag
                         bllGeneralInfo.Data_GeneralInfo.Elementname = "OrgansationAssociatedAuditorInvolvementInFinancialConsultantCapitalMarkConsultantCashString"
@@ -265,7 +270,7 @@ Partial Public Class ClsImportXMLFormAoc4
                         bllGeneralInfo.AddGeneralInfo()
 
                         If n.Item("DetailsCompetencyCoreSROPropertyCertificateReportingDescription") IsNot Nothing Then
-                            bllGeneralInfo.Data_GeneralInfo.Data = getValue("DetailsCompetencyCoreSROPropertyCertificateReportingDescription")
+                            bllGeneralInfo.Data_GeneralInfo.Data = n.Item("DetailsCompetencyCoreSROPropertyCertificateReportingDescription").InnerText
                         End If
                         bllGeneralInfo.Data_GeneralInfo.Fyear = flag
                         bllGeneralInfo.Data_GeneralInfo.Elementname = "SROCoreCompetencyReportDescription"
@@ -313,6 +318,7 @@ Partial Public Class ClsImportXMLFormAoc4
 
         ' A new instance begins the batch of meeting facts, which is written by the Insert at the
         ' end of the method.
+        If Me.bllGeneralInfo IsNot Nothing Then Me.bllGeneralInfo.Insert(Me._LocalTmpCompId, Me.exp)
         Me.bllGeneralInfo = New GeneralInfo_BLL
         If getValue("MeetingHeldIndicator").ToLower = "false" Then
             Me.bllGeneralInfo.Data_GeneralInfo.Data = 0
@@ -393,7 +399,7 @@ Partial Public Class ClsImportXMLFormAoc4
             strResult = "Category10"
         ElseIf strText = "Code11" Then
             strResult = "Category11"
-        ElseIf strText = "Code10" Then
+        ElseIf strText = "Code12" Then
             strResult = "Category12".ToLower()
         Else
             strResult = strText
