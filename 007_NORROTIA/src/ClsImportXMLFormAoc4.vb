@@ -58,14 +58,14 @@ Partial Public Class ClsImportXMLFormAoc4
     'Two type of Import for Form Aoc4 one without validating from ROC and one with validation from ROC
 
     Public Function ImportFormAoca4() As Boolean
-        ' Starts True, so cancelling the dialog or an exception before the copy still reports
-        ' success; after a copy it holds CopyRocFile's result.
+        ' Starts False, so cancelling the dialog or an exception reports failure; after a copy
+        ' it holds CopyRocFile's result.
         Dim lbimportStatus As Boolean
 
         Try
             liFinYear = GlobalFinancialYear
 
-            lbimportStatus = True
+            lbimportStatus = False
 
             Dim fileInput As New OpenFileDialog
             fileInput.Title = "Import Form Aoc4"
@@ -85,7 +85,7 @@ Partial Public Class ClsImportXMLFormAoc4
                 FunImportWithXIRBRL()
             End If
         Catch ex1 As Exception
-
+            lbimportStatus = False
         End Try
         Return lbimportStatus
 
@@ -237,6 +237,7 @@ Partial Public Class ClsImportXMLFormAoc4
         frmWait = New frm_wait
         frmWait.Show()
         Application.DoEvents()
+        Try
 
         'Financial details
         FunImportWithXIRBRL()
@@ -275,6 +276,7 @@ Partial Public Class ClsImportXMLFormAoc4
                             ' company id, the year and the original document.
                             fmExist.SendOption("AOC2", _LocalTmpCompId, liFinYear, XmlPath)
                             Dim lsres As DialogResult = fmExist.ShowDialog()
+                            fmExist.Dispose()
                             fmExist = Nothing
                         End If
                     End If
@@ -285,6 +287,9 @@ Partial Public Class ClsImportXMLFormAoc4
                 End If
             End If
         End If
+        Finally
+            frmWait.Dispose()
+        End Try
 
     End Sub
 
@@ -299,6 +304,7 @@ Partial Public Class ClsImportXMLFormAoc4
             frmWait.Show()
             Application.DoEvents()
             ' Reads back the temp copy made by ImportFormAoca4.
+            xmlImport = New XmlDocument
             xmlImport.Load(lsTempXmlPath)
             Dim nodeLisT As XmlNodeList = xmlImport.GetElementsByTagName("ROCapproval")
             If nodeLisT.Count > 0 Then
