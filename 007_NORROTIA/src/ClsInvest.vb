@@ -120,6 +120,10 @@ Public Class ClsInvest
                         Dim i = Me.rt.LoadRtfFile(outdir & "\" & newfilename)
                     Catch ex As Exception
                     End Try
+                    Try
+                        System.IO.File.Delete(outdir & "\" & newfilename)
+                    Catch ex As Exception
+                    End Try
 
 
                     ' All three get the record count minus one. For example, 5 records write 4.
@@ -127,9 +131,9 @@ Public Class ClsInvest
                     RtfHelper.SetColText("Cy", Me.rt, ds.Tables(Constants.DataType_Details).Rows.Count - 1) 'No of rows in data
                     RtfHelper.SetColText("CT", Me.rt, ds.Tables(Constants.DataType_Details).Rows.Count - 1) 'No of rows in data
 
-                    ' Counts how many cells with each tag have been seen so far. That count n is
-                    ' the data row index, so the first cell tagged BB07 reads Rows(1), the second
-                    ' reads Rows(2), and so on.
+                    ' Counts how many cells with each tag have been seen before. That count n is
+                    ' the data row index, so the first cell tagged BB07 reads Rows(0), the second
+                    ' reads Rows(1), and so on.
                     Dim rows As Hashtable = New Hashtable
                     Try
                         ' Year columns are expected as Cy3, Cy4, and so on, in document order.
@@ -152,15 +156,15 @@ Public Class ClsInvest
                                     Continue For
                                 End If
                                 Dim n As Integer = 0
-                                ' Increments the existing count, or starts it at 1 on the first
+                                ' Increments the existing count, or starts it at 0 on the first
                                 ' occurrence of the tag.
-                                If rows(li(1)) IsNot Nothing Then 'adding for new tagging(a row can have some different tags)
-                                    n = rows(li(1))
-                                    rows(li(1)) = n + 1
-                                    n = rows(li(1))
+                                If rows(li(1).get_Text) IsNot Nothing Then 'adding for new tagging(a row can have some different tags)
+                                    n = rows(li(1).get_Text)
+                                    rows(li(1).get_Text) = n + 1
+                                    n = rows(li(1).get_Text)
                                 Else
-                                    rows.Add(li(1), 1)
-                                    n = rows(li(1))
+                                    rows.Add(li(1).get_Text, 0)
+                                    n = rows(li(1).get_Text)
                                 End If
                                 ' The first matching branch wins. The li(2) names are checked
                                 ' first, then the li(1) tags, then the li(3) texts.
@@ -179,7 +183,7 @@ Public Class ClsInvest
                                     ' become empty strings.
                                     RtfHelper.SetValueToNode(li(3), (DataHelper.IfNull(dt1.Tables(DataType_Details).Rows(0).Item(Constants.AddressLine1), "") & " " & DataHelper.IfNull(dt1.Tables(DataType_Details).Rows(0).Item(Constants.AddressLine2), "") & " " & DataHelper.IfNull(dt1.Tables(DataType_Details).Rows(0).Item(Constants.AddressLine3), "") & "  " & DataHelper.IfNull(dt1.Tables(DataType_Details).Rows(0).Item(Constants.Ssd_Birr), "")).ToString.ToUpper)
                                 ElseIf li(2).get_Text = "sn" Then
-                                    ' Writes n + 1, so the first occurrence of a row shows 2.
+                                    ' Writes n + 1, so the first occurrence of a row shows 1.
                                     RtfHelper.SetValueToNode(li(3), CStr(n + 1))
 
                                 ElseIf li(1).get_Text = "BB01" Then
@@ -271,7 +275,7 @@ Public Class ClsInvest
 
                         Try
                             Try
-                                ' Only FName is written. The GUID-named copy remains in outdir.
+                                ' Only FName is written. The GUID-named copy was removed after loading.
                                 RTFTEMP.SaveRtf(outdir & "\" & FName)
 
                             Catch ex As Exception
