@@ -70,6 +70,10 @@ Public Class ClsPrintRtf
 
                 If (System.IO.File.Exists(Wtemplatefilepath & "\" & tempfile)) Then
                     Wsubfindbk(tempfile)
+                    Try
+                        System.IO.File.Delete(Wtemplatefilepath & "\" & tempfile)
+                    Catch ex As Exception
+                    End Try
                 End If
             Catch ex As Exception
             End Try
@@ -272,6 +276,10 @@ Public Class ClsPrintRtf
                     Catch ex As Exception
                         LoadRptInFrm = False
                     End Try
+                    Try
+                        System.IO.File.Delete(Wtemplatefilepath & "\" & tempfile)
+                    Catch ex As Exception
+                    End Try
 
                     Try
                         ' Same sequence rule as in Wsubfindbk, but tested on the third cell: each
@@ -320,10 +328,11 @@ Public Class ClsPrintRtf
                         Try
                             Try
                                 ' The copy made from the filled tree is what gets saved, and a
-                                ' save failure is swallowed without a message.
+                                ' save failure is shown in a message.
                                 svfilesavergb.SaveRtf(Wtemplatefilepath & "\" & FName)
+                                LoadRptInFrm = True
                             Catch ex As Exception
-
+                                MsgBox(ex.Message.ToString())
                             End Try
                         Catch ex As Exception
                         End Try
@@ -379,7 +388,9 @@ Public Class ClsPrintRtf
             Try
                 Try
                     svfilesavergb.SaveRtf(Savefilename)
+                    AddValueWithCtrl = True
                 Catch ex As Exception
+                    MsgBox(ex.Message.ToString())
                 End Try
             Catch ex As Exception
                 MsgBox(ex.Message.ToString())
@@ -426,10 +437,9 @@ Public Class ClsPrintRtf
                     SupTable17Director &= "<อก.1.2 : " & rowD("WADT1D_Name").ToString() & " ตำแหน่ง " & rowD("WADT1D_Title").ToString() _
                   & " ที่อยู่ " & wsubskkad1(CInt(rowD("ID")))
                 Next
-                ' Remove(1, 1) drops the character at index 1 of the joined text. With no director
-                ' rows the text is empty, Remove throws, and the caller's catch leaves the cell
-                ' unfilled.
-                SupTable17Director = SupTable17Director.Remove(1, 1).Trim()
+                ' The joined text is trimmed. With no director rows the text is empty and the
+                ' cell is filled with an empty value.
+                SupTable17Director = SupTable17Director.Trim()
             End If
         End If
     End Function
