@@ -260,9 +260,9 @@ Public Class ClsRegTrans
                                     ElseIf Nodetext(3).Trim() = "BeneficiryFolioNo" Then
                                         clsrtf.SetNodeText(Nodetext(2), CStr(ds.Tables("Trntr").Rows(next_row)("FolioNo")))
                                     ElseIf Nodetext(3).Trim() = "DebentureNo" Then
-                                        ' Needs dsplit to have been loaded by an earlier
-                                        ' GetSplitValue call in this object's life; otherwise the
-                                        ' lookup yields Nothing.
+                                        ' The split list is reloaded here so the lookup reads the
+                                        ' current data.
+                                        GetSplitData()
                                         clsrtf.SetNodeText(Nodetext(2), GetSplitValueByFolio(CInt(ds.Tables("Trntr").Rows(next_row)("fld_MasId")), CStr(ds.Tables("Trntr").Rows(next_row)("SerialNo")), CStr(ds.Tables("Trntr").Rows(next_row)("FolioNo"))))
                                     ElseIf Nodetext(3).Trim() = "AppliedMoney" Then
                                         clsrtf.SetNodeText(Nodetext(2), CStr(ds.Tables("Trntr").Rows(next_row)("AppliedMoney")))
@@ -336,6 +336,10 @@ Public Class ClsRegTrans
                         End Try
                     Catch exRtfen As Exception
 
+                    End Try
+                    Try
+                        IO.File.Delete(Sourcepath & "\" & mytempfile)
+                    Catch delexp As Exception
                     End Try
                     '####################################################################################################
 
