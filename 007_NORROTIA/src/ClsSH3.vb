@@ -12,7 +12,7 @@ Public Class ClsSh3
     ''' Template location. ReplaceRptInFrm joins this value, a backslash and the template file
     ''' name, both to test that the template exists and as the source it copies.
     ''' </summary>
-    Public rtfpath As String = Application.StartupPath + "\RTF\SH_3A_Age_Structure_2012_V1.rtf"
+    Public rtfpath As String = Application.StartupPath + "\RTF"
     Private Filename As String
     Public outputpath As String
     ''' <summary>
@@ -152,6 +152,10 @@ Public Class ClsSh3
                         reval = rtfCm.LoadRtfFile(wordpath & "\" & copyfilename)
                     Catch ex As Exception
                     End Try
+                    Try
+                        File.Delete(wordpath & "\" & copyfilename)
+                    Catch ex As Exception
+                    End Try
                     ' These three calls run before the field loop and receive the last row
                     ' index of the data table. For example, a 5-row table passes 4 and an
                     ' empty table passes -1.
@@ -161,8 +165,8 @@ Public Class ClsSh3
 
 
                     Dim rtselnodesRCd As RtfTreeNodeCollection
-                    ' Maps each field key (element 8 of the field list) to how many times that
-                    ' key has been seen so far. The count is used as the data row index.
+                    ' Maps each field key (element 8 of the field list) to the data row index
+                    ' of its latest occurrence, counted from zero.
                     Dim hst As New Hashtable()
                     Dim rtfns As ArrayList
                     Dim row As Integer
@@ -188,17 +192,17 @@ Public Class ClsSh3
                                 If Not (rtfns(2).ToString() = "" Or rtfns(8) Is Nothing) Then
                                     row = 0
 
-                                    ' The first time a key appears, row is 1. Each later
+                                    ' The first time a key appears, row is 0. Each later
                                     ' appearance adds one. For example, on the third field
-                                    ' with the same key row is 3: DragDTP prints "4" and
-                                    ' DragDTP_to reads Rows(3). A row at or past the table's
+                                    ' with the same key row is 2: DragDTP prints "3" and
+                                    ' DragDTP_to reads Rows(2). A row at or past the table's
                                     ' row count throws, and that field stays unreplaced.
                                     If Not (hst(rtfns(8)) Is Nothing) Then
                                         row = CType(hst(rtfns(8)), Integer)
                                         hst(rtfns(8)) = row + 1
                                         row = CType(hst(rtfns(8)), Integer)
                                     Else
-                                        hst.Add(rtfns(8), 1)
+                                        hst.Add(rtfns(8), 0)
                                         row = CType(hst(rtfns(8)), Integer)
                                     End If
 
