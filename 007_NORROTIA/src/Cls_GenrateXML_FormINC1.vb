@@ -713,7 +713,7 @@ Public Class Cls_GenrateXML_FormINC1
 
         If Not (m_dsXml Is Nothing) Then
             If Not (m_dsXml.Tables(Web_GenrateXML.XmlStructureMas.xmlStructureMas) Is Nothing) Then
-                If Not (m_dsData.Tables(Web_GenrateXML.Table.tblFile) Is Nothing) Then
+                If Not (m_dsData Is Nothing) AndAlso Not (m_dsData.Tables(Web_GenrateXML.Table.tblFile) Is Nothing) Then
                     Dim row As DataRow
 
                     ' Chooses which half of the structure to emit from the tblFile row found by
@@ -971,7 +971,7 @@ Public Class Cls_GenrateXML_FormINC1
 
         For Each param_name In paramname
             count = 0
-            rowsParams = e_Dataset.Select("param_val_id='" & param_name)
+            rowsParams = e_Dataset.Select("param_val_id='" & param_name & "'")
 
             For Each drParams In rowsParams
                 If CheckString(drParams("param_val_value")).Trim.Length > 0 Then
