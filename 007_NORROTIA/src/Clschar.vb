@@ -100,8 +100,9 @@ Public Class Clschar
     ''' <summary>
     ''' Copies the template to a uniquely named working file and fills every tagged table cell. It
     ''' then drops content after the last table and saves the result as FName in the generated
-    ''' folder. The returned path is built the same way on every path through the method, including
-    ''' a missing template or a failed step, so the file it names may not exist.
+    ''' folder. The returned path is built the same way on every path through the method except a
+    ''' failed load or save, which is reported and returns an empty string, so the file it names may
+    ''' not exist.
     ''' </summary>
     Public Function ReplaceRptInFrm(ByVal Templatefilename As String, ByVal FName As String, ByVal place As String, ByVal dd As DateTimePicker, ByVal dirName As String, ByVal desg As String) As String
 
@@ -132,12 +133,19 @@ Public Class Clschar
                         End Try
                     End If
 
-                    ' A load failure is ignored, and the steps below then work on whatever FRich
-                    ' holds.
+                    ' A load failure is reported and the method returns an empty string without
+                    ' filling or saving anything.
                     Try
                         FRich = New Net.Sgoliver.NRtfTree.Core.RtfTree
                         FRich.LoadRtfFile(generatedpath & "\" & g_rtffile_al1)
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, gv_ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return ""
+                    Finally
+                        Try
+                            System.IO.File.Delete(generatedpath & "\" & g_rtffile_al1)
+                        Catch ex As Exception
+                        End Try
                     End Try
 
                     ' Each of the three marked rows is passed the data row count minus one, for
@@ -353,7 +361,7 @@ Public Class Clschar
 
                         ' The filled tree is copied into a second tree, trailing content after the
                         ' last table is removed there, and that copy is saved as FName. The GUID
-                        ' working file is not deleted here and stays in the generated folder.
+                        ' working file was deleted once it was loaded.
                         Dim sRTFtext As Net.Sgoliver.NRtfTree.Core.RtfTree
 
                         NRtfTreeUtil.Copy(sRTFtext, FRich)
@@ -363,6 +371,8 @@ Public Class Clschar
                             Try
                                 sRTFtext.SaveRtf(generatedpath & "\" & FName)
                             Catch ex As Exception
+                                MessageBox.Show(ex.Message, gv_ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                Return ""
                             End Try
                         Catch ex As Exception
                         End Try
