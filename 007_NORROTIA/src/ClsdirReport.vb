@@ -89,13 +89,13 @@ Public Class ClsdirReport
         strNoShare = noshrepar
         strRecordLine = recodlinepar
         strDCession = dcessionpar
-        ' A failure to create the folder is swallowed, so construction still succeeds; later
-        ' copies into the folder then fail inside ReplaceRptInFrm's handlers rather than here.
+        ' A failure to create the folder is rethrown, so construction fails here rather than
+        ' later inside ReplaceRptInFrm's handlers.
         If Not System.IO.Directory.Exists(exportPath) Then
             Try
                 Dim di As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(exportPath)
             Catch e As Exception
-
+                Throw
             End Try
         End If
         ' Runs last, after every id field has been set, because the data calls take those ids as
@@ -129,12 +129,14 @@ Public Class ClsdirReport
     ''' Builds the report and returns exportPath plus FName. It copies the template to a GUID-named
     ''' working file, deletes any earlier output with the same name, loads and fills the RTF tree
     ''' tag by tag, then copies, clears and saves it as FName. Almost every step is wrapped in an
-    ''' empty handler, and the path is returned even when the template is missing or a step failed.
+    ''' empty handler; a failed load or save is rethrown after the working file is deleted, but the
+    ''' path is still returned when the template is missing or another step failed.
     ''' Callers must therefore check that the file exists rather than trust the return value.
     ''' </summary>
     Public Function ReplaceRptInFrm(ByVal Templatefilename As String, ByVal FName As String, ByVal place As String, ByVal dd As System.Windows.Forms.DateTimePicker, ByVal dirName As String, ByVal desg As String) As String
         If File.Exists(rtfpath & "\" & Templatefilename) = True Then
-            Dim tempfile As String
+            Dim tempfile As String = Nothing
+            Dim failure As Exception = Nothing
             Try
                 ' A new GUID per call gives each run its own working file, so concurrent or
                 ' repeated runs do not share a copy; the delete just below only matters on a name
@@ -163,12 +165,13 @@ Public Class ClsdirReport
                         End Try
                     End If
                     Try
-                        ' A load error is ignored, so the filling below runs against whatever
-                        ' objRtfTree then holds and may throw inside the outer handlers.
+                        ' A load error is kept and rethrown, so the filling below is skipped and
+                        ' the error reaches the caller.
                         objRtfTree = New Net.Sgoliver.NRtfTree.Core.RtfTree
                         Dim uid = objRtfTree.LoadRtfFile(exportPath & "\" & tempfile)
                     Catch ex As Exception
-
+                        failure = ex
+                        Throw
                     End Try
                     ' Each of these header tags is passed Rows.Count - 1 of the entity list, the
                     ' index of its last row: with four rows the index is 3, and with an empty
@@ -254,7 +257,7 @@ Public Class ClsdirReport
                                     ElseIf items(1).sdtvar = GlobalObjects.fldPaidUpShares Then
                                         SetNodeText(items(1), fn_ChkObjectForClient(GetAdviceAddress(applicationId)))
                                     ElseIf items(1).sdtvar = GlobalObjects.fldPaidUpAmount Then
-                                        SetNodeText(items(1), fn_ChkObjectForClient(GetTradeCity(memberId)))
+                                        SetNodeText(items(1), fn_ChkObjectForClient(GetTradeCity(applicationId)))
                                     ElseIf items(1).sdtvar = GlobalObjects.fldStateText Then
                                         SetNodeText(items(1), fn_ChkObjectForClient(GetTradeStateCode(applicationId)))
                                     ElseIf items(1).sdtvar = GlobalObjects.fldCurrencyText Then
@@ -510,11 +513,11 @@ Public Class ClsdirReport
 
                         Try
                             Try
-                                ' Save errors are swallowed by both nested handlers, so a failed
-                                ' save returns the same path as a successful one.
+                                ' A save error is kept and raised to the caller once the working
+                                ' copy has been removed.
                                 finalTree.SaveRtf(exportPath & "\" & FName)
                             Catch ex As Exception
-
+                                failure = ex
                             End Try
                         Catch ex As Exception
 
@@ -526,14 +529,21 @@ Public Class ClsdirReport
                 End If
             Catch ex As Exception
 
+            Finally
+                Try
+                    If tempfile IsNot Nothing AndAlso File.Exists(exportPath & "\" & tempfile) Then File.Delete(exportPath & "\" & tempfile)
+                Catch ex As Exception
+
+                End Try
             End Try
+            If failure IsNot Nothing Then Throw failure
         Else
             ' The dialog result is not checked; after the message the method still falls through
             ' to return the output path.
             Dim rslt As DialogResult = MessageBox.Show("Template file is missing.Kindly copy template files to the location", MB_EXCLAMATION, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
-        ' Reached on every path, success or failure, with the export folder and FName joined by a
-        ' backslash.
+        ' Reached on every path except a failed load or save, with the export folder and FName
+        ' joined by a backslash.
         Return exportPath & "\" & FName
     End Function
     ''' <summary>
