@@ -129,25 +129,28 @@ Public Class Clsprintaoc4Rtf
                         End Try
 
                     End If
+                    Dim loaded As Boolean = False
                     Try
 
-                        ' A load failure is swallowed, and the table walk then runs against
-                        ' whatever tree is referenced.
+                        ' A load failure is swallowed, and the table walk and save are then
+                        ' skipped.
                         rtftree = New RtfTree()
 
                         Dim AF As Int32 = rtftree.LoadRtfFile(_wpath & "\" & fName1)
+                        loaded = (AF = 0)
 
                     Catch ex As Exception
 
                     End Try
 
+                    If loaded Then
                     ' InsertTableRows is given the row count minus one, so a dataset with 3 rows
                     ' passes 2 and an empty one passes -1.
                     InsertTableRows("", rtftree, SearchedData.Tables("").Rows.Count - 1)
                     InsertTableRows("", rtftree, SearchedData.Tables("").Rows.Count - 1)
 
-                    ' Maps each table's element 2 value to how many tables with that value have
-                    ' been seen so far; the count is used as a row index.
+                    ' Maps each table's element 2 value to the zero-based position of the latest
+                    ' table seen with that value; it is used as a row index.
                     Dim dict As New Hashtable
 
                     Try
@@ -172,14 +175,14 @@ Public Class Clsprintaoc4Rtf
                                     ' Both branches below assign srnosencid, so this starting
                                     ' value is replaced before any row lookup.
                                     Dim srnosencid As Integer = 525
-                                    ' For example, three tables sharing a key get 1, 2 and 3, so
-                                    ' the first of them reads row index 1 rather than row 0.
+                                    ' For example, three tables sharing a key get 0, 1 and 2, so
+                                    ' the first of them reads row index 0.
                                     If dict(res1(2)) IsNot Nothing Then
                                         srnosencid = dict(res1(2))
                                         dict(res1(2)) = srnosencid + 1
                                         srnosencid = dict(res1(2))
                                     Else
-                                        dict.Add(res1(2), 1)
+                                        dict.Add(res1(2), 0)
                                         srnosencid = dict(res1(2))
                                     End If
                                     ' This test runs before the fixed markers: the first "01" cell
@@ -246,7 +249,9 @@ Public Class Clsprintaoc4Rtf
                                         ReplaceTextInCell(res1(7), "")
                                     Else If res1(7).GetText() = "12" Then
                                         If SearchedData.Tables("") IsNot Nothing Then
-                                            If SearchedData.Tables("").Rows.Count > 0 Then
+                                            If SearchedData.Tables("").Rows.Count > 0 AndAlso IsDBNull(SearchedData.Tables("").Rows(srnosencid)("")) Then
+                                                ReplaceTextInCell(res1(7), "")
+                                            ElseIf SearchedData.Tables("").Rows.Count > 0 Then
                                                 ' The stored number is converted to a date by
                                                 ' UtilHelper.NumberToDate and printed day-month-year
                                                 ' with dashes.
@@ -271,7 +276,9 @@ Public Class Clsprintaoc4Rtf
                                         End If
                                     Else If res1(7).GetText() = "14" Then
                                         If SearchedData.Tables("") IsNot Nothing Then
-                                            If SearchedData.Tables("").Rows.Count > 0 Then
+                                            If SearchedData.Tables("").Rows.Count > 0 AndAlso IsDBNull(SearchedData.Tables("").Rows(srnosencid)("")) Then
+                                                ReplaceTextInCell(res1(7), "")
+                                            ElseIf SearchedData.Tables("").Rows.Count > 0 Then
                                                 Dim donr As Decimal = CheckNull(SearchedData.Tables("").Rows(srnosencid)(""), "")
                                                 Dim dtstr As Date = UtilHelper.NumberToDate(donr)
                                                 ReplaceTextInCell(res1(7), dtstr.Date().ToString("dd-MM-yyyy"))
@@ -308,7 +315,9 @@ Public Class Clsprintaoc4Rtf
                                         ReplaceTextInCell(res1(7), "")
                                     Else If res1(7).GetText() = "19" Then
                                         If SearchedData.Tables("") IsNot Nothing Then
-                                            If SearchedData.Tables("").Rows.Count > 0 Then
+                                            If SearchedData.Tables("").Rows.Count > 0 AndAlso IsDBNull(SearchedData.Tables("").Rows(srnosencid)("")) Then
+                                                ReplaceTextInCell(res1(7), "")
+                                            ElseIf SearchedData.Tables("").Rows.Count > 0 Then
                                                 Dim donr As Decimal = CheckNull(SearchedData.Tables("").Rows(srnosencid)(""), "")
                                                 Dim dtstr As Date = UtilHelper.NumberToDate(donr)
                                                 ReplaceTextInCell(res1(7), dtstr.Date().ToString("dd-MM-yyyy"))
@@ -367,7 +376,13 @@ Public Class Clsprintaoc4Rtf
                     Catch ex As Exception
 
                     End Try
+                    End If
 
+                    Try
+                        File.Delete(_wpath & "\" & fName1)
+                    Catch ex As Exception
+
+                    End Try
 
                 End If
             Catch ex As Exception
