@@ -114,8 +114,14 @@ Public Class ClsprintKmp
                     Try
                         rtfDoc = New Net.Sgoliver.NRtfTree.Core.RtfTree
                         Dim l As Integer = rtfDoc.LoadRtfFile(outdir & "\" & fname1)
+                        If l < 0 Then Throw New InvalidDataException()
                     Catch ex As Exception
-
+                        Throw
+                    Finally
+                        Try
+                            System.IO.File.Delete(outdir & "\" & fname1)
+                        Catch ex As Exception
+                        End Try
                     End Try
                     '替换套表标记
                     RtfTagHelper.ReplaceCountTag("@kmcount", rtfDoc, dsMain.Tables("KmpDetail").Rows.Count - 1)
@@ -200,7 +206,7 @@ Public Class ClsprintKmp
                                             ' A value other than zero is rendered through
                                             ' UtilHelper.YearNumToCZ; zero writes a single
                                             ' full-width comma instead.
-                                            If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstje"), "StringValue").ToString.Trim <> 0 Then
+                                            If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstje"), "StringValue").ToString.Trim <> "" AndAlso ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstje"), "StringValue").ToString.Trim <> 0 Then
                                                 RtfTagHelper.SetTagValue(alitem(2), UtilHelper.YearNumToCZ(ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstje"), "StringValue")))
                                             Else
                                                 RtfTagHelper.SetTagValue(alitem(2), "，")
@@ -233,7 +239,7 @@ Public Class ClsprintKmp
                                     ' The stored value is converted with CInt and looked up
                                     ' through GetCodeText; an empty lookup result writes an empty
                                     ' value.
-                                    If dsMain.Tables(M_TBNAME.映像资料表名).Rows.Count > 0 And GetCodeText(CInt(ShareFun.GetValue(dsMain.Tables(M_TBNAME.映像资料表名).Rows(0)("jgkstime"), "StringValue"))) <> "" Then
+                                    If dsMain.Tables(M_TBNAME.映像资料表名).Rows.Count > 0 AndAlso ShareFun.GetValue(dsMain.Tables(M_TBNAME.映像资料表名).Rows(0)("jgkstime"), "StringValue").ToString.Trim <> "" AndAlso GetCodeText(CInt(ShareFun.GetValue(dsMain.Tables(M_TBNAME.映像资料表名).Rows(0)("jgkstime"), "StringValue"))) <> "" Then
                                         RtfTagHelper.SetTagValue(alitem(2), GetCodeText(CInt(ShareFun.GetValue(dsMain.Tables(M_TBNAME.映像资料表名).Rows(0)("jgkstime"), "StringValue"))))
                                     Else
                                         RtfTagHelper.SetTagValue(alitem(2), "")
@@ -252,13 +258,13 @@ Public Class ClsprintKmp
                                 ElseIf alitem(0).GetStringValue = "@bjkstje" Then
                                     ' Same zero rule as jgkstje, except that zero writes an empty
                                     ' value rather than a comma.
-                                    If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("bjkstje"), "StringValue").ToString.Trim <> 0 Then
+                                    If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("bjkstje"), "StringValue").ToString.Trim <> "" AndAlso ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("bjkstje"), "StringValue").ToString.Trim <> 0 Then
                                         RtfTagHelper.SetTagValue(alitem(2), UtilHelper.YearNumToCZ(ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("bjkstje"), "StringValue")))
                                     Else
                                         RtfTagHelper.SetTagValue(alitem(2), "")
                                     End If
                                 ElseIf alitem(0).GetStringValue = "@jgkstjr" Then
-                                    If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstjr"), "StringValue").ToString.Trim <> 0 Then
+                                    If ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstjr"), "StringValue").ToString.Trim <> "" AndAlso ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstjr"), "StringValue").ToString.Trim <> 0 Then
                                         RtfTagHelper.SetTagValue(alitem(2), UtilHelper.YearNumToCZ(ShareFun.GetValue(dsMain.Tables(M_TBNAME.登记主表名).Rows(0)("jgkstjr"), "StringValue")))
                                     Else
                                         RtfTagHelper.SetTagValue(alitem(2), "")
@@ -304,7 +310,7 @@ Public Class ClsprintKmp
                                 ElseIf alitem(0).GetStringValue = "@fggzjd" Then
                                     ' Same zero rule as the main-table amounts, applied to the
                                     ' selected KmpDetail row; zero writes an empty value.
-                                    If ShareFun.GetValue(dsMain.Tables("KmpDetail").Rows(cur_index)("fggzjd"), "StringValue").ToString.Trim <> 0 Then
+                                    If ShareFun.GetValue(dsMain.Tables("KmpDetail").Rows(cur_index)("fggzjd"), "StringValue").ToString.Trim <> "" AndAlso ShareFun.GetValue(dsMain.Tables("KmpDetail").Rows(cur_index)("fggzjd"), "StringValue").ToString.Trim <> 0 Then
                                         RtfTagHelper.SetTagValue(alitem(2), CStr(UtilHelper.YearNumToCZ(dsMain.Tables("KmpDetail").Rows(cur_index)("fggzjd"))))
                                     Else
                                         RtfTagHelper.SetTagValue(alitem(2), "")
