@@ -165,7 +165,13 @@ Public Class Clssh10
                         rtffile.LoadRtfFile(strRtfPath1 + "" & a1)
 
                     Catch ex As Exception
+                        Throw
+                    Finally
+                        Try
+                            File.Delete((strRtfPath1 + "" & a1))
+                        Catch ex2 As Exception
 
+                        End Try
                     End Try
 
                     ' Both calls receive the index of the last register row. For an empty table,
@@ -246,8 +252,8 @@ Public Class Clssh10
                                         Call A.ec.vzg(lststr1(1), "")
                                     End If
                                 ElseIf lststr1(0).Tag = "DirName" Then
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullname"), "").ToString.Trim) <> 0 Then
-                                        Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullname"), ""))))
+                                    If A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullname"), "").ToString.Trim <> "" Then
+                                        Call A.ec.vzg(lststr1(1), CStr(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullname"), "")))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
                                     End If
