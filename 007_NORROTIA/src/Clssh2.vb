@@ -31,8 +31,8 @@ Public Class Clssh2
     Public outputpath As String = ""
     Dim rtfTree As Net.Sgoliver.NRtfTree.Core.RtfTree
     ''' <summary>
-    ''' Report rows for the selected period. The nth tag sharing the same descriptor reads row n of
-    ''' the first table.
+    ''' Report rows for the selected period. The nth tag sharing the same descriptor reads row n - 1
+    ''' of the first table.
     ''' </summary>
     Dim RTFXbrl_DS As DataSet
     ''' <summary>
@@ -120,11 +120,15 @@ Public Class Clssh2
                     End If
                     Try
                         rtfTree = New Net.Sgoliver.NRtfTree.Core.RtfTree
-                        ' If loading fails, the error is swallowed and filling continues on
-                        ' whatever rtfTree holds.
+                        ' If loading fails, the error is swallowed and nothing is filled or saved.
                         rtfTree.LoadRtfFile(tempdir + "\" + rtfTemplateCopy)
                     Catch ex As Exception
-
+                        Return (tempdir + "\" + FName)
+                    Finally
+                        Try
+                            File.Delete(tempdir + "\" + rtfTemplateCopy)
+                        Catch ex As Exception
+                        End Try
                     End Try
 
                     ' Both helpers receive the index of the last report row. For an empty table
@@ -150,15 +154,15 @@ Public Class Clssh2
                                 End If
                                 Dim count As Integer
                                 count = 0
-                                ' The nth sighting of a key gives count = n. For example, the
-                                ' third tag with one descriptor gets count 3, reads Rows(3), and a
-                                ' ListRowValue tag writes "4".
+                                ' The nth sighting of a key gives count = n - 1. For example, the
+                                ' third tag with one descriptor gets count 2, reads Rows(2), and a
+                                ' ListRowValue tag writes "3".
                                 If dupchk(ar(1)) IsNot Nothing Then
                                     count = dupchk(ar(1))
                                     dupchk(ar(1)) = count + 1
                                     count = dupchk(ar(1))
                                 Else
-                                    dupchk.Add(ar(1), 1)
+                                    dupchk.Add(ar(1), 0)
                                     count = dupchk(ar(1))
                                 End If
                                 ' Only the first matching branch writes. A DataMargeNode with no
