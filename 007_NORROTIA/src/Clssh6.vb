@@ -65,15 +65,15 @@ Public Class Clssh6
 
         Dim ex As Exception
 
-        ' If creating the folder fails, the error is swallowed and construction goes on. Later
-        ' file operations in that folder then fail inside ReplaceRptInFrm's own handlers.
+        ' If creating the folder fails, the error is passed on to the caller and no instance is
+        ' built.
         If Not System.IO.Directory.Exists(tempdir) Then
 
             Try
                 Dim di As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(tempdir)
 
             Catch ex
-
+                Throw
             End Try
 
         End If
@@ -102,7 +102,7 @@ Public Class Clssh6
 
         Else
             shMonthFrom = 190001
-            shMonthTo = 202001
+            shMonthTo = Integer.MaxValue
 
         End If
         tableData_Form_SH6 = objForm_SH6_BLL.GetData_Form_SH6(shMonthFrom, shMonthTo, Egov.FirmId)
@@ -164,11 +164,12 @@ Public Class Clssh6
 
 
                     Try
-                        ' If loading throws, the error is swallowed and rtftree stays the new,
-                        ' empty tree, so the steps below still run against it.
+                        ' If loading throws, the error goes to the outer handler, so nothing is
+                        ' filled or saved.
                         rtftree = New RtfTree()
                         Dim exres As Integer = rtftree.LoadRtfFile(tempdir & "\" & afName)
                     Catch ex As Exception
+                        Throw
 
 
                     End Try
@@ -359,6 +360,13 @@ Public Class Clssh6
 
             Catch ex As Exception
 
+            Finally
+                If afName IsNot Nothing AndAlso System.IO.File.Exists(tempdir & "\" & afName) Then
+                    Try
+                        System.IO.File.Delete(tempdir & "\" & afName)
+                    Catch ex As Exception
+                    End Try
+                End If
             End Try
         Else
             ' Shown when the template file is absent. The answer is not used, and no file is
