@@ -106,12 +106,12 @@ Public Class CommiteeUpdate
     End Sub
 
     Private Sub listofCOMM_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles listCommiteeMaster.MouseDoubleClick
-        new_Function()
+        update_Function()
     End Sub
 
     Private Sub listofCOMM_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles listCommiteeMaster.KeyDown
         If e.KeyCode = Keys.Enter Then
-            new_Function()
+            update_Function()
         ElseIf e.KeyCode = Keys.Delete Then
             Delete_Commitee()
         End If
