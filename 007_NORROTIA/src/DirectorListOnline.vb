@@ -23,12 +23,12 @@ Public Class DirectorListOnline
             ' next call's result.
             strRespExistence = httpRequestObj.GetResponse("http://www.mca.gov.in/DCAPortalWeb/cin/cinData.do", "POST", True, "", "")
             ' Reuses the same object so the cookies carry over, and sends the first response's
-            ' final URL as Referer; an exception in either call ends processing with no message.
+            ' final URL as Referer; an exception in either call ends processing with a message.
             strRespExistence = httpRequestObj.GetResponse("http://www.mca.gov.in/DCAPortalWeb/cin/viewCompMasterKeyMgmntData.do", "POST", False, httpRequestObj.PreviousUrl, "wp_type=LLP&wp_no=" & strCIN)
             FillDirectorData(strRespExistence)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -50,7 +50,7 @@ Public Class DirectorListOnline
                 tblNodeCollection = objHtmlDoc.DocumentNode.SelectNodes("//table[@width='100%' and @border='0' and @cellpadding='0' and @cellspacing='0']")
 
 
-                If tblNodeCollection.Count >= 5 Then
+                If tblNodeCollection IsNot Nothing AndAlso tblNodeCollection.Count > 5 Then
 
                     tblNode = tblNodeCollection.Item(5)
 
@@ -79,7 +79,7 @@ Public Class DirectorListOnline
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
