@@ -201,6 +201,11 @@ Partial Public Class DirectorMasterAddidtionldetails
             frmWait.Close()
 
             Dim resultMess As System.Windows.Forms.DialogResult = MessageBox.Show("Successfully Save.", "Message", MessageBoxButtons.OK, MessageBoxIcon.None)
+            ' Reload the director list and the saved address and details, so the ids point at the
+            ' new record and a second save updates it.
+            dsDirecot = BplDirmast.GetDirectorList(objsession.CompanyUID)
+            filllstadres()
+            cls_filllstdetail()
         Else
             frmWait.Close()
             Dim resultMess As System.Windows.Forms.DialogResult = MessageBox.Show(webex.DatabaseError, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
