@@ -254,6 +254,8 @@ Partial Public Class DirectorMasterAddidtionldetails
         CheckBox10.Checked = False
         CheckBox4.Checked = False
         CheckBox5.Checked = False
+        CheckBox6.Checked = False
+        CheckBox7.Checked = False
         TxtCode.Text = ""
         txtpincode.Text = ""
         TxtBldgName.Text = ""
