@@ -72,15 +72,16 @@ Partial Public Class DirectorMasterAddidtionldetails
         Dim strInputSaveXmlFilePath_short As String = Application.StartupPath
         Dim file_name_shortpath As String = ("\Xml_Excel\Processed_ITRU_InputDoc_XML_")
 
-        ' The stamp uses hh, the 12-hour clock, so a run at 2:05:09 PM gives "020509" for its last
-        ' six digits, the same as 2:05:09 AM.
-        Dim file_name As String = strInputSaveXmlFilePath_short & file_name_shortpath & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml"
+        ' The stamp uses HH, the 24-hour clock, so a run at 2:05:09 PM gives "140509" for its last
+        ' six digits, unlike "020509" for 2:05:09 AM.
+        Dim file_name As String = strInputSaveXmlFilePath_short & file_name_shortpath & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml"
         Application.DoEvents()
         ' This local frm hides the form-level frm field, which this method leaves untouched.
         Dim frm As New frm_wait
         frm.Show()
         Application.DoEvents()
 
+        Try
         Dim cls As New cls_Dir3KYC(intCompId, intbalsheetid)
 
         ' When Validate returns False, no file is generated and no save dialog opens.
@@ -118,6 +119,9 @@ Partial Public Class DirectorMasterAddidtionldetails
             End If
 
         End If
+        Finally
+            frm.Dispose()
+        End Try
         frm = Nothing
     End Sub
 
