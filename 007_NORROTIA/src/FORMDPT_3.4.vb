@@ -105,21 +105,26 @@ Partial Public Class FORMDPT_3
         Dim reader As PdfReader = New PdfReader(sourceFile)
         Dim stamper As PdfStamper
         Dim minor As Char = "0"c
-        Dim output As FileStream = New FileStream(strm, FileMode.Create)
-        ' Passing False for append writes a complete new file instead of an incremental update.
-        stamper = New PdfStamper(reader, output, minor, False)
+        Dim output As FileStream = Nothing
+        Try
+            output = New FileStream(strm, FileMode.Create)
+            ' Passing False for append writes a complete new file instead of an incremental update.
+            stamper = New PdfStamper(reader, output, minor, False)
 
-        Dim form As AcroFields
-        form = stamper.AcroFields
+            Dim form As AcroFields
+            form = stamper.AcroFields
 
-        Dim xfa As XfaForm = form.Xfa
-        xfa.FillXfaForm(xmlfilename)
+            Dim xfa As XfaForm = form.Xfa
+            xfa.FillXfaForm(xmlfilename)
 
-        ' Leaving flattening off keeps the filled fields editable; closing the stamper writes the
-        ' output before the reader is released.
-        stamper.FormFlattening = False
-        stamper.Close()
-        reader.Close()
+            ' Leaving flattening off keeps the filled fields editable; closing the stamper writes the
+            ' output before the reader is released.
+            stamper.FormFlattening = False
+            stamper.Close()
+        Finally
+            If output IsNot Nothing Then output.Dispose()
+            reader.Close()
+        End Try
     End Sub
 
 
