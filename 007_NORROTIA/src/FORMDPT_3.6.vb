@@ -54,7 +54,8 @@ Partial Public Class FORMDPT_3
             ' Disposes the wait window whether or not the check succeeded.
             dpr.Dispose()
         Catch ex As Exception
-
+            If dpr IsNot Nothing Then dpr.Dispose()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
