@@ -75,9 +75,11 @@ Partial Public Class frm_Form1A
                         ComboBox2T1.Text = A.k.sj(244997)
                     End If
                     ' Reads from a different table of dsSaham than the one the guards checked, so
-                    ' that table and the indexed row must exist when this runs.
-                    If CheckNull(dsSaham.Tables(A.k.sj(245064)).Rows(A.j.re(30692))(A.k.sj(245097)), A.k.sj(220912)).ToString.Trim.Length > A.j.re(30696) Then
-                        cmbJumlahSahamDdalamMmilikBadan.Text = GetJumlahSahamText(CheckNull(dsSaham.Tables(A.k.sj(245064)).Rows(A.j.re(30700))(A.k.sj(245097)), A.k.sj(220912)))
+                    ' that table and the indexed row are checked here before they are read.
+                    If dsSaham.Tables(A.k.sj(245064)) IsNot Nothing AndAlso dsSaham.Tables(A.k.sj(245064)).Rows.Count > A.j.re(30692) AndAlso dsSaham.Tables(A.k.sj(245064)).Rows.Count > A.j.re(30700) Then
+                        If CheckNull(dsSaham.Tables(A.k.sj(245064)).Rows(A.j.re(30692))(A.k.sj(245097)), A.k.sj(220912)).ToString.Trim.Length > A.j.re(30696) Then
+                            cmbJumlahSahamDdalamMmilikBadan.Text = GetJumlahSahamText(CheckNull(dsSaham.Tables(A.k.sj(245064)).Rows(A.j.re(30700))(A.k.sj(245097)), A.k.sj(220912)))
+                        End If
                     End If
                     ' The length test uses the trimmed text, but the untrimmed cell goes through
                     ' CStr to SetJumlahSahamDisetor, so surrounding spaces reach that method.
