@@ -176,7 +176,7 @@ Partial Public Class FormADT_1
     ''' <summary>
     ''' DoWork runs on a worker thread, so InvokeRequired is normally True. Invoke then runs
     ''' adt1_IncLoaderData on the UI thread and blocks the worker until it returns. Exceptions are
-    ''' caught and ignored here, so the worker finishes without reporting an error.
+    ''' caught here and their message is shown to the user in a warning box.
     ''' </summary>
     Private Sub adt1_IncarcareDate(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles IncarcareDate.DoWork
         Try
@@ -186,6 +186,7 @@ Partial Public Class FormADT_1
                 Dim vas As IAsyncResult = BeginInvoke(New adtDelegate(AddressOf adt1_IncLoaderData))
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, sys_GetNameProgram, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
         End Try
     End Sub
