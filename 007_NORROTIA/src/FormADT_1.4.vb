@@ -118,7 +118,13 @@ Partial Public Class FormADT_1
         ' Nothing is written unless validation passes; on failure this form closes and the
         ' collected errors open in a separate summary window.
         If obj_gen.Validate Then
-            obj_gen.GenerateXml(FinalXMLSavepath)
+            Try
+                obj_gen.GenerateXml(FinalXMLSavepath)
+            Catch ex As Exception
+                frmWait.Close()
+                Dim r As DialogResult = MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
 
             frmWait.Close()
             Application.DoEvents()
@@ -129,7 +135,7 @@ Partial Public Class FormADT_1
 
                 Dim svdlg As New SaveFileDialog
                 svdlg.Title = "Forms - W-23AC Our Clients"
-                svdlg.Filter = "ADT-1|*.xml"
+                svdlg.Filter = "ADT-1|*.pdf"
                 svdlg.FileName = "ADT-1 " & (constcls.auditadt_subid)
                 Dim ss As DialogResult = svdlg.ShowDialog
                 If ss = Windows.Forms.DialogResult.OK Then
@@ -175,18 +181,26 @@ Partial Public Class FormADT_1
         Dim pdfVersion As Char = ChrW(0)
         ' The final True puts the stamper in append mode, so the template's original bytes are
         ' kept and the filled data is added as an incremental update.
-        stamper = New PdfStamper(reader, New FileStream(outputPath, FileMode.Create), pdfVersion, True)
-        fields = stamper.AcroFields
-        Dim xfa As XfaForm = fields.Xfa
-        ' The XML is merged into the template's XFA form data, so element names in the generated
-        ' XML must match the form's data structure.
-        xfa.FillXfaForm(xmlPath)
-        ' Flattening stays off, so the filled fields remain editable in the output PDF.
-        stamper.FormFlattening = False
-        ' Closing the stamper writes the PDF and closes its FileStream; the reader is closed only
-        ' after that.
-        stamper.Close()
-        reader.Close()
+        Dim fs As New FileStream(outputPath, FileMode.Create)
+        Try
+            stamper = New PdfStamper(reader, fs, pdfVersion, True)
+            fields = stamper.AcroFields
+            Dim xfa As XfaForm = fields.Xfa
+            ' The XML is merged into the template's XFA form data, so element names in the generated
+            ' XML must match the form's data structure.
+            xfa.FillXfaForm(xmlPath)
+            ' Flattening stays off, so the filled fields remain editable in the output PDF.
+            stamper.FormFlattening = False
+            ' Closing the stamper writes the PDF and closes its FileStream; the reader is closed only
+            ' after that.
+            stamper.Close()
+        Catch
+            fs.Close()
+            File.Delete(outputPath)
+            Throw
+        Finally
+            reader.Close()
+        End Try
     End Sub
 #End Region
 
@@ -253,17 +267,17 @@ Partial Public Class FormADT_1
             If Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58 Then
                 e.Handled = True
             Else
-                e.Handled = False
+                e.Handled = True
             End If
         Else
             If Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58 Then
-                e.Handled = True
-            Else
                 e.Handled = False
+            Else
+                e.Handled = True
             End If
         End If
         If Asc(e.KeyChar) = 8 Then
-            e.Handled = True
+            e.Handled = False
         End If
     End Sub
 #End Region
@@ -386,6 +400,10 @@ Partial Public Class FormADT_1
             ' The wait form is disposed whether or not the call succeeded.
             waitForm.Dispose()
         Catch ex As Exception
+            If waitForm IsNot Nothing Then
+                waitForm.Dispose()
+            End If
+            Dim dr2 As DialogResult = MessageBox.Show(ex.Message)
 
         End Try
     End Sub
