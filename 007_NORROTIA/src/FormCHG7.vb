@@ -75,14 +75,22 @@ Public Class FormCHG7
         ' Pumps messages so the wait window can paint before the form thread blocks on the data
         ' call.
         Application.DoEvents()
-        Call GetData()
-        Call Show_GrdRagester()
+        Dim loadError As String = Nothing
+        Try
+            Call GetData()
+            Call Show_GrdRagester()
+        Catch ex As Exception
+            loadError = ex.Message
+        End Try
         ' Close, then Dispose, with DoEvents after each so the wait window is removed from the
         ' screen before control returns to the user.
         frm.Close()
         Application.DoEvents()
         frm.Dispose()
         Application.DoEvents()
+        If loadError IsNot Nothing Then
+            MessageBox.Show(loadError, DataCl.G_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     ''' <summary>
@@ -115,7 +123,8 @@ Public Class FormCHG7
     ''' written until SaveData calls Insert afterwards.
     ''' </summary>
     Private Sub insert()
-        ' Runs through RowCount - 1, so the grid's last row is also passed to AddFrom_CHG7.
+        ' Runs through RowCount - 1 but skips the grid's new-entry row, which CheckData does not
+        ' check either.
         For Row As Integer = 0 To Me.grd__reg_FormCHG4.RowCount - 1
             If Me.grd__reg_FormCHG4.Rows(Row).IsNewRow Then Continue For
             ' A blank Id becomes 0; DeleteRowToolStripMenuItem_Click treats a row whose Id is not
@@ -445,8 +454,8 @@ Public Class FormCHG7
     Private Sub On_Load(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' On the worker thread InvokeRequired is true, so Invoke runs GetInsertData on the UI
-            ' thread and holds the worker until it finishes. Any exception from the load is caught
-            ' below and discarded without a message.
+            ' thread and holds the worker until it finishes. GetInsertData reports a failed load
+            ' itself; anything else is caught below and discarded without a message.
             If Me.InvokeRequired Then
                 Me.Invoke(New LoadDataDelegate(AddressOf GetInsertData))
             Else
@@ -611,6 +620,8 @@ Public Class FormCHG7
             ' Closed and disposed whether or not a remark dialog was shown.
             frm.Close()
             frm.Dispose()
+        Else
+            frm.Dispose()
         End If
 
     End Sub
@@ -631,8 +642,9 @@ Public Class FormCHG7
 
     ''' <summary>
     ''' Deletes the row under irow_selected: a stored row through DeleteRec followed by a reload, an
-    ''' unsaved row only from the grid. Any exception, such as from an irow_selected of -1, ends the
-    ''' handler without a message.
+    ''' unsaved row only from the grid. An exception before the wait window opens, such as from an
+    ''' irow_selected of -1, ends the handler without a message; a later one closes the window and
+    ''' shows the error.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
         Dim id As Integer
@@ -678,6 +690,12 @@ Public Class FormCHG7
                 End If
             End If
         Catch ex As Exception
+            If frm IsNot Nothing AndAlso Not frm.IsDisposed Then
+                frm.Close()
+                frm.Dispose()
+                Application.DoEvents()
+                MessageBox.Show(ex.Message, DataCl.G_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
     End Sub
 
@@ -815,16 +833,26 @@ Public Class FormCHG7
         ' Stops at RowCount - 2, so the last grid row is never checked, in line with the bound
         ' used by the cell validation.
         For Row As Integer = 0 To Me.grd__reg_FormCHG4.RowCount - 2
-            ' An amount cell that is empty or blank is coloured red; the amount itself is checked
-            ' only for being present here.
-            If NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(7).Value, [String].Empty).Trim.Length = 0 Then
+            ' An amount cell that is empty, blank or not a number is coloured red.
+            If NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(7).Value, [String].Empty).Trim.Length = 0 OrElse Not IsNumeric(NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(7).Value, [String].Empty).Trim) Then
                 Me.grd__reg_FormCHG4.Rows(Row).Cells(7).Style.BackColor = Color.Red
                 _CheckData = False
             End If
 
+            ' A filled date cell that CDate cannot read is coloured red, and the date pairs of
+            ' that row are then skipped.
+            Dim datesReadable As Boolean = True
+            For Each dateCol As Integer In New Integer() {3, 4, 12, 13, 16, 17, 18}
+                If NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(dateCol).Value, [String].Empty).Trim.Length > 0 AndAlso Not IsDate(Me.grd__reg_FormCHG4.Rows(Row).Cells(dateCol).Value) Then
+                    Me.grd__reg_FormCHG4.Rows(Row).Cells(dateCol).Style.BackColor = Color.Red
+                    datesReadable = False
+                    _CheckData = False
+                End If
+            Next
+            If Not datesReadable Then Continue For
+
             ' Creation date (3) after registration date (4) fails. For example, 12 May in cell 3
-            ' and 10 May in cell 4 colours both cells red. Text that CDate cannot read as a date
-            ' raises an exception, which this method does not catch.
+            ' and 10 May in cell 4 colours both cells red.
             If NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(3).Value, [String].Empty).Trim.Length > 0 And NVL(Me.grd__reg_FormCHG4.Rows(Row).Cells(4).Value, [String].Empty).Trim.Length > 0 Then
                 dt_from = CDate(Me.grd__reg_FormCHG4.Rows(Row).Cells(4).Value)
                 dt_to = CDate(Me.grd__reg_FormCHG4.Rows(Row).Cells(3).Value)
