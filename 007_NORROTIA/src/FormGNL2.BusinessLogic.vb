@@ -124,6 +124,7 @@ Partial Public Class frm_FormGNL2
 
                                 Dim oProcess = Process.Start(dlg.FileName)
                             Catch ex As Exception
+                                MessageBox.Show(ex.Message)
                             End Try
                         End If
                     End If
@@ -161,21 +162,26 @@ Partial Public Class frm_FormGNL2
         Dim reader As PdfReader
         reader = New PdfReader(modXfa)
 
-        Dim fs As New FileStream(pdfFile, FileMode.Create)
-        ' The version character '0' keeps the template's PDF version, and append mode adds the
-        ' changes as an incremental update after the original bytes.
-        Dim st = New PdfStamper(reader, fs, CChar("0"), True)
-        Dim form As AcroFields = st.AcroFields
-        Dim xfa As XfaForm = form.Xfa
+        Dim fs As FileStream = Nothing
+        Try
+            fs = New FileStream(pdfFile, FileMode.Create)
+            ' The version character '0' keeps the template's PDF version, and append mode adds the
+            ' changes as an incremental update after the original bytes.
+            Dim st = New PdfStamper(reader, fs, CChar("0"), True)
+            Dim form As AcroFields = st.AcroFields
+            Dim xfa As XfaForm = form.Xfa
 
-        ' The whole XFA dataset is replaced from the XML file, so fields missing from the XML end
-        ' up empty.
-        xfa.FillXfaForm(xmlFile)
-        st.FormFlattening = False
-        ' The stamper is closed first because it writes the output and still reads from the
-        ' reader.
-        st.Close()
-        reader.Close()
+            ' The whole XFA dataset is replaced from the XML file, so fields missing from the XML end
+            ' up empty.
+            xfa.FillXfaForm(xmlFile)
+            st.FormFlattening = False
+            ' The stamper is closed first because it writes the output and still reads from the
+            ' reader.
+            st.Close()
+        Finally
+            If fs IsNot Nothing Then fs.Dispose()
+            reader.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' The same handler runs for every option box, so the field states are always recomputed from
@@ -244,7 +250,9 @@ Partial Public Class frm_FormGNL2
     End Sub
     Private Sub Signature_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt_signature.TextChanged, __nd26b715881de3752c4e857a1.TextChanged
 
+        Dim pos As Integer = txt_signature.SelectionStart
         txt_signature.Text = txt_signature.Text.ToUpper
+        txt_signature.SelectionStart = pos
 
     End Sub
     ''' <summary>
@@ -276,7 +284,7 @@ Partial Public Class frm_FormGNL2
             frm.Show()
             Application.DoEvents()
             ' Only a True result from getval closes the wait window early and shows the message;
-            ' any exception is swallowed, which leaves the window undisposed.
+            ' any exception disposes the window and is shown in a message.
             If (getval("a", "a", "a")) Then
                 frm.Close()
                 Dim dr As DialogResult = MessageBox.Show("The Form 8833 is Disabled.")
@@ -285,7 +293,8 @@ Partial Public Class frm_FormGNL2
             frm.Dispose()
 
         Catch ex As Exception
-
+            If frm IsNot Nothing Then frm.Dispose()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
