@@ -137,8 +137,8 @@ Partial Public Class FormINC29Capitalstruct
         TextBentukAsetnya.Text = ""
     End Sub
     ''' <summary>
-    ''' Runs as the BackgroundWorker's DoWork handler and passes SaveData to the form's thread
-    ''' through Invoke or BeginInvoke. Form controls may only be touched from the thread that
+    ''' Runs as the BackgroundWorker's DoWork handler and runs SaveData on the form's thread,
+    ''' through Invoke or a direct call. Form controls may only be touched from the thread that
     ''' created them.
     ''' </summary>
     Private Sub SaveForm_INC(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -146,9 +146,10 @@ Partial Public Class FormINC29Capitalstruct
             If InvokeRequired Then
                 Invoke(New MyDelegate(AddressOf SaveData))
             Else
-                BeginInvoke(New MyDelegate(AddressOf SaveData))
+                SaveData()
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -168,7 +169,15 @@ Partial Public Class FormINC29Capitalstruct
         WebEx = BrasatiaException.BrasatiaException.getNewObject
         notApp_BLL = New W23ACBLL.FormNoINC_BLL
 
-        SaveForm_INC()
+        Try
+            SaveForm_INC(Nothing, Nothing)
+        Catch ex As Exception
+            myWait.Close()
+            myWait.Dispose()
+            notApp_BLL = Nothing
+            MessageBox.Show(ex.Message, ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End Try
 
         If notApp_BLL.Insert29(_initiator, WebEx) Then
             GetData()
@@ -377,7 +386,7 @@ Partial Public Class FormINC29Capitalstruct
                 End If
                 If Val(TextBentukAsetnya.Text) > Val(TextSahamtidakditerbitkan.Text) Then
                     MessageBox.Show(MSG_BENTUK_ASET_MELEBIHI, ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    TextSahamtidakditerbitkan.Focus()
+                    TextBentukAsetnya.Focus()
                     Return mvalid
                 End If
                 ' Only JENIS_PERUSAHAAN_B limits TextSahamtidakditerbitkan, to BATAS_SAHAM. A
