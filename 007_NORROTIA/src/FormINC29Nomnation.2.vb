@@ -128,9 +128,10 @@ Partial Public Class FormINC29Nomnation
                     Me.cmb_VitrciudtT.ItemData.Add(ConvertHi2Unicode(dr("DoCode"), ""))
                 Next
             End If
-            ' Selects the first district, which assumes the District table produced at least one
-            ' row.
-            Me.cmb_VitrciudtT.SelectedIndex = 0
+            ' Selects the first district when the District table produced at least one row.
+            If Me.cmb_VitrciudtT.Items.Count > 0 Then
+                Me.cmb_VitrciudtT.SelectedIndex = 0
+            End If
         End If
     End Sub
 
@@ -214,6 +215,7 @@ Partial Public Class FormINC29Nomnation
         SendLabelValue(lbl_Field27, txt_Field27)
         SendLabelValue(lbl_Field28, txt_Field28)
         SendLabelValue(lbl_State1, cmb_State1)
+        ' Slots 30, 38 and 39 repeat the values of boxes 18, 23 and 22: the form has no boxes of their own.
         SendLabelValue(lbl_Field18, txt_Field18)
         SendLabelValue(lbl_Option2, cmb_Option2)
         SendLabelValue(lblIdProof, cmb_IdProof)
