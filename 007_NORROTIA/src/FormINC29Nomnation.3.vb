@@ -435,8 +435,8 @@ Partial Public Class FormINC29Nomnation
     ''' <summary>
     ''' DoWork runs off the UI thread, so InvokeRequired is normally True, and MyDataBinding is run
     ''' on the UI thread through a blocking Invoke. The other branch queues it with BeginInvoke
-    ''' without waiting. Invoke rethrows errors from MyDataBinding here, where the Catch absorbs
-    ''' them, so the worker completes normally.
+    ''' without waiting. Invoke rethrows errors from MyDataBinding here, and the Catch passes
+    ''' them on, so the worker reports them as its error.
     ''' </summary>
     Private Sub backgrounder_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles backgrounder.DoWork
         Try
@@ -448,7 +448,17 @@ Partial Public Class FormINC29Nomnation
                 Dim theary As IAsyncResult = BeginInvoke(myDataBind)
             End If
         Catch ex As Exception
+            Throw
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Raised on the UI thread when the load ends; a load that failed is reported here.
+    ''' </summary>
+    Private Sub backgrounder_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles backgrounder.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, NamaProyek, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     ''' <summary>
@@ -473,6 +483,7 @@ Partial Public Class FormINC29Nomnation
         ' Repaints the form so the wait window is drawn before the blocking work starts.
         Me.Refresh()
 
+        Try
         _exception = BrasatiaException.BrasatiaException.getNewObject()
         _bll = New W23ACBLL.FormNoINC_BLL
         ' Must follow the creation of the new BLL, because the entries are added to that instance
@@ -498,9 +509,11 @@ Partial Public Class FormINC29Nomnation
         End If
         ' The BLL is dropped and the wait window disposed whatever the outcome; the next save
         ' builds both again.
+        Finally
         _bll = Nothing
         frm.Dispose()
         Me.Refresh()
+        End Try
     End Sub
    
     ''' <summary>
