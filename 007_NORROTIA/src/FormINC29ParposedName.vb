@@ -141,8 +141,8 @@ Public Class FormINC29ParposedName
         End If
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' Any exception raised by LoadAllData through Invoke is caught and dropped, which leaves
-        ' the controls as the designer set them.
+        ' Any exception raised by LoadAllData through Invoke is caught and shown on the UI thread,
+        ' and saving is turned off so the stored answers are not replaced by the defaults.
         Try
             ' On the worker thread InvokeRequired is True, so Invoke runs LoadAllData on the UI
             ' thread while the worker waits. The data access therefore also runs on the UI thread.
@@ -155,7 +155,13 @@ Public Class FormINC29ParposedName
             End If
 
         Catch ex As Exception
+            Me.Invoke(New Action(Of String)(AddressOf ShowLoadError), ex.Message)
         End Try
+    End Sub
+
+    Private Sub ShowLoadError(ByVal message As String)
+        btn_save.Enabled = False
+        MessageBox.Show(message, gblMessageHeading, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     Private Sub btn_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_save.Click
