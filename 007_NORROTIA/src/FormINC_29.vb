@@ -245,6 +245,8 @@ Public Class FormINC_29
             retVal = "Πλήρης Ανάκτηση Αχρεωστήτου - Διαγραφή επί σχεδίου εκκαθαριστικού"
         ElseIf code = "5509" Then
             retVal = "Πλήρης Ανάκτηση Αχρεωστήτου - Μερική Εφαρμογή"
+        ElseIf code = "5511" Then
+            retVal = "Πλήρης Ανάκτηση Αχρεωστήτου (Ο.Μ. ΕΠΕ)-Λήψη Υπ Όψη Κατά την Έκδοση Εκκαθαριστικού"
         ElseIf code = "5513" Then
             retVal = "Απόφαση Δικαστηρίου"
         ElseIf code = "5515" Then
@@ -513,6 +515,7 @@ Public Class FormINC_29
         tmpDetailsForm = New frm_wait
         tmpDetailsForm.Show()
         Me.Refresh()
+        Try
         exceptionObj = BrasatiaException.BrasatiaException.getNewObject
         formNoINCBLL29 = New W23ACBLL.FormNoINC_BLL
         SaveValuesINC29()
@@ -533,10 +536,12 @@ Public Class FormINC_29
             Application.DoEvents()
             Dim tmpres As DialogResult = MessageBox.Show(exceptionObj.DatabaseError, frmMainForm.strProgDesc, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
+        Finally
         ' Released on both paths. On success, LoadINC29Tbl1 has already replaced and released it.
         formNoINCBLL29 = Nothing
         tmpDetailsForm.Dispose()
         Me.Refresh()
+        End Try
     End Sub
 #End Region
     ''' <summary>
@@ -588,8 +593,8 @@ Public Class FormINC_29
     ''' <summary>
     ''' Runs on a worker thread, so InvokeRequired is normally True and Invoke runs LoadFormData on
     ''' the UI thread, blocking the worker until it ends. The BeginInvoke branch covers a call made
-    ''' on the UI thread. An exception from LoadFormData comes back through Invoke and is dropped by
-    ''' the empty Catch, which leaves the form partly filled.
+    ''' on the UI thread. An exception from LoadFormData comes back through Invoke and is reported
+    ''' by ShowLoadError, which also disables saving of the partly filled form.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
@@ -602,8 +607,13 @@ Public Class FormINC_29
                 Me.BeginInvoke(d)
             End If
         Catch ex As Exception
+            Me.BeginInvoke(New Action(Of String)(AddressOf ShowLoadError), ex.Message)
         End Try
 
+    End Sub
+    Private Sub ShowLoadError(ByVal message As String)
+        btn_save.Enabled = False
+        MessageBox.Show(message, frmMainForm.strProgDesc, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
     ''' <summary>
     ''' When the second question is answered yes, the third is forced to yes and unlocked. Checking
@@ -635,7 +645,7 @@ Public Class FormINC_29
     End Sub
     ''' <summary>
     ''' Deletes the row at currentRowIndex after confirmation. A row whose stored ID is above 0 is
-    ''' deleted through deleteArtcals, and the grid is then rebuilt from a fresh DataSet. A row
+    ''' deleted through deleteArtcals, then the DataSet is reloaded and the row removed from the grid. A row
     ''' without such an ID is only removed from the grid. Any exception, such as an index outside
     ''' the rows, is swallowed.
     ''' </summary>
@@ -643,8 +653,8 @@ Public Class FormINC_29
         If MessageBox.Show("Θέλετε να διαγράψετε την επιλεγμένη γραμμή;", frmMainForm.strProgDesc, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Try
                 deleteArtId = EncodeToString(grd_detailsArti.Rows(currentRowIndex).Cells(0).Value, "0")
-                ' Only stored rows go to the database. Here only the table and the grid are
-                ' reloaded; the answers are left as they are.
+                ' Only stored rows go to the database. Here only the table is reloaded and the
+                ' row removed from the grid; the answers are left as they are.
                 If deleteArtId > 0 Then
                     tmpDetailsForm = New frm_wait
                     tmpDetailsForm.Show()
@@ -653,7 +663,7 @@ Public Class FormINC_29
                     exceptionObj = BrasatiaException.BrasatiaException.getNewObject
                     If formNoINCBLL29.deleteArtcals(frmMainForm.strTaxYear, deleteArtId, exceptionObj) Then
                         LoadINC29Tbl1()
-                        DisplaygrdArtical()
+                        grd_detailsArti.Rows.RemoveAt(currentRowIndex)
                         tmpDetailsForm.Close()
                         Me.Refresh()
                         Dim tmpres As DialogResult = MessageBox.Show("Η διαγραφή ολοκληρώθηκε", frmMainForm.strProgDesc, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -664,14 +674,15 @@ Public Class FormINC_29
                     End If
                     tmpDetailsForm.Dispose()
                     Application.DoEvents()
-                    ' Skips the local RemoveAt, because the grid has already been rebuilt without
-                    ' the deleted row.
+                    ' Skips the local RemoveAt, because the deleted row has already been removed
+                    ' from the grid.
                     Exit Sub
                 End If
                 ' The row was never stored, so it is removed from the grid only.
                 grd_detailsArti.Rows.RemoveAt(currentRowIndex)
                 MessageBox.Show("Η διαγραφή ολοκληρώθηκε", frmMainForm.strProgDesc, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
+                If Not tmpDetailsForm Is Nothing Then tmpDetailsForm.Dispose()
             End Try
         End If
     End Sub
