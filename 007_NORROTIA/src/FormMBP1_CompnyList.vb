@@ -176,8 +176,8 @@ Public Class FormMBP1_CompnyList
 
     ''' <summary>
     ''' When _Flag is True, every item with a blank shareholding is checked and listed in _slt for
-    ''' the prompt, and every other item goes into slt. For example, A (blank) and B ("10") give
-    ''' _slt {A} and slt {B}, so only B is exported. When _Flag is False, both lists stay empty and
+    ''' the prompt, and every item goes into slt. For example, A (blank) and B ("10") give
+    ''' _slt {A} and slt {A, B}, so both are exported. When _Flag is False, both lists stay empty and
     ''' clsPrintMBP1 receives an empty slt.
     ''' </summary>
     Sub printPdfwithoutsharcapital(Optional ByVal _Flag As Boolean = True)
@@ -190,6 +190,7 @@ Public Class FormMBP1_CompnyList
                 If lvw_FormMBP1_CompanyList.Items(ComnAll_Idx).SubItems(1).Text.Trim.Length = 0 Then
                     lvw_FormMBP1_CompanyList.Items(ComnAll_Idx).Checked = True
                     _slt.Add(CStr(lvw_FormMBP1_CompanyList.Items(ComnAll_Idx).SubItems(0).Text))
+                    slt.Add(CStr(lvw_FormMBP1_CompanyList.Items(ComnAll_Idx).SubItems(0).Text))
                 Else
                     slt.Add(CStr(lvw_FormMBP1_CompanyList.Items(ComnAll_Idx).SubItems(0).Text))
                 End If
