@@ -54,11 +54,14 @@ Public Class FormMBP_4Excel
         Me.FwaitFrm = New frm_wait
         Me.FwaitFrm.Show()
         Application.DoEvents()
-        Me.getData()
-        Me.FwaitFrm.Close()
-        Application.DoEvents()
-        Me.FwaitFrm.Dispose()
-        Application.DoEvents()
+        Try
+            Me.getData()
+        Finally
+            Me.FwaitFrm.Close()
+            Application.DoEvents()
+            Me.FwaitFrm.Dispose()
+            Application.DoEvents()
+        End Try
     End Sub
     Private Sub getData()
         _MBP_4_BLLObj = New MBP_4_BLL
@@ -135,12 +138,15 @@ Public Class FormMBP_4Excel
             wExcel.ActiveSheet.Columns("33").Hidden = False
             wExcel.ActiveSheet.Columns("34").Hidden = False
 
-            ' After this release the RCW is detached, so wExcel must not be used again without
-            ' being reassigned.
-            Dim i As Integer = System.Runtime.InteropServices.Marshal.ReleaseComObject(wExcel)
-
         Catch ex As Exception
 
+        Finally
+            ' After this release the RCW is detached, so wExcel must not be used again without
+            ' being reassigned.
+            If wExcel IsNot Nothing Then
+                Dim i As Integer = System.Runtime.InteropServices.Marshal.ReleaseComObject(wExcel)
+            End If
+            wExcel = Nothing
         End Try
 
     End Sub
