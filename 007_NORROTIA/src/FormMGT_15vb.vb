@@ -92,13 +92,18 @@ Public Class FormMGT_15vb
         F_wait = New frm_wait()
         F_wait.Show()
         Application.DoEvents()
-        FetchDataFromDatabase()
-        FillVerifiedCombo()
-        GetDataFromDataBaseToControlMD()
-        F_wait.Close()
-        Application.DoEvents()
-        F_wait.Dispose()
-        Application.DoEvents()
+        Try
+            FetchDataFromDatabase()
+            FillVerifiedCombo()
+            GetDataFromDataBaseToControlMD()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            F_wait.Close()
+            Application.DoEvents()
+            F_wait.Dispose()
+            Application.DoEvents()
+        End Try
     End Sub
     Private Sub FormMGT_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
@@ -111,7 +116,7 @@ Public Class FormMGT_15vb
     ''' <summary>
     ''' The worker only hands Initialize back to the UI thread, because it touches controls. From
     ''' the worker thread InvokeRequired is true, so Invoke runs Initialize and waits for it.
-    ''' Exceptions are caught and ignored, which leaves the fields as the designer set them.
+    ''' Initialize reports a failed load itself; any other exception is caught and ignored.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -315,7 +320,6 @@ Public Class FormMGT_15vb
         Me.SetMDRadioDatecontent(lblName, rub_AGM)
         Me.SetMDcontent(lblchName, Txt_Name)
         Me.SetMDcontent(lblMemberatt, Txt_Member)
-        Me.SetMDRadioDatecontent(lblName, rub_AGM)
         Me.SetMDRadioDatecontent(lblwetherquo, rubqoioum)
         Me.SetMDcontent(lblBuss, Txt_Busseness)
         Me.SetMDcontent(lbl_participation, Txt_Particular)
@@ -504,7 +508,7 @@ Public Class FormMGT_15vb
         ElseIf Len(Trim(Txt_Member.Text)) = 0 Then
             MessageBox.Show("Please enter the number of members present.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Member.Focus()
-        ElseIf CDbl(Txt_Member.Text) = 0 Then
+        ElseIf Not IsNumeric(Txt_Member.Text) OrElse CDbl(Txt_Member.Text) = 0 Then
             MessageBox.Show("The number of members present cannot be zero.", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Txt_Member.Focus()
         ElseIf rubqoioum.Checked = False And rgb_Wether.Checked = False Then
@@ -657,7 +661,7 @@ Public Class FormMGT_15vb
 
     ''' <summary>
     ''' KillTask's result decides whether the message naming NamePDFMGT15 appears. The wait window
-    ''' is disposed either way, and exceptions are ignored.
+    ''' is disposed either way, and an exception is shown in a message.
     ''' </summary>
     Private Sub btn_UplTemp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_UplTemp.Click
         Try
@@ -671,6 +675,8 @@ Public Class FormMGT_15vb
             Application.DoEvents()
             F_wait.Dispose()
         Catch ex As Exception
+            If F_wait IsNot Nothing Then F_wait.Dispose()
+            MessageBox.Show(ex.Message, AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
