@@ -59,8 +59,9 @@ Partial Public Class FormNoINC
     ''' the lookup lists, all on the calling thread.
     ''' </summary>
     Private Sub FormNoINC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.KeyDown, MyBase.Load, BackgroundWorker1.DoWork
+        If Me.InvokeRequired Then Return
         Me.WindowState = FormWindowState.Maximized
-        BackgroundWorker1.RunWorkerAsync()
+        If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
         LoadMasterData()
         LoadLookups()
     End Sub
@@ -82,27 +83,30 @@ Partial Public Class FormNoINC
         frmWait = New frm_wait
         frmWait.Show()
         Application.DoEvents()
-        ' LoadFromINC must run first, because it fills dsFromINC for the current mVasRecordID
-        ' before the later steps use it.
-        LoadFromINC()
-        ShowFromINC()
-        LoadDistrict()
-        SetControls()
-        ' The wait form is closed and then disposed, with DoEvents after each step so the screen
-        ' repaints before control returns to the user.
-        frmWait.Close()
-        Application.DoEvents()
-        frmWait.Dispose()
-        Application.DoEvents()
+        Try
+            ' LoadFromINC must run first, because it fills dsFromINC for the current mVasRecordID
+            ' before the later steps use it.
+            LoadFromINC()
+            ShowFromINC()
+            LoadDistrict()
+            SetControls()
+        Finally
+            ' The wait form is closed and then disposed, with DoEvents after each step so the screen
+            ' repaints before control returns to the user.
+            frmWait.Close()
+            Application.DoEvents()
+            frmWait.Dispose()
+            Application.DoEvents()
+        End Try
     End Sub
 
     ''' <summary>
-    ''' Runs whenever the type selection changes. It reloads the district list and rebuilds the type
-    ''' list, then refetches the sub-work list and the registry-office list.
+    ''' Runs whenever the type selection changes. It reloads the district list and fills the type
+    ''' list when it is empty, then refetches the sub-work list and the registry-office list.
     ''' </summary>
     Private Sub LoadLookups() Handles cboType.SelectedIndexChanged
         LoadDistrict()
-        FillTypeCombo()
+        If cboType.Items.Count = 0 Then FillTypeCombo()
         LoadSubwork()
         LoadRoc()
     End Sub
