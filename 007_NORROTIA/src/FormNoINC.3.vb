@@ -58,7 +58,8 @@ Partial Public Class FormNoINC
         objBLL.Data_FormINC.Id = CLng(IsNull(cbo.Tag, ""))
 
         ' With no selection (SelectedIndex -1) the ItemData lookup can throw. The exception is
-        ' ignored, and this call then leaves DataInput unassigned.
+        ' ignored, and this call then saves an empty answer.
+        objBLL.Data_FormINC.DataInput = ""
         Try
             objBLL.Data_FormINC.DataInput = CStr(cbo.ItemData(cbo.SelectedIndex))
         Catch ex As Exception
@@ -69,9 +70,8 @@ Partial Public Class FormNoINC
     End Sub
 
     ''' <summary>
-    ''' The matching row only decides whether the box is touched at all. Its state comes from
-    ''' objBLL.Data_FormINC.DataInput, so objBLL must exist when this runs. A DataInput of 1 checks
-    ''' the box and any other number clears it.
+    ''' The matching row decides whether the box is touched at all, and its state comes from that
+    ''' row's Nilai value. A stored 1 checks the box and any other number clears it.
     ''' </summary>
     Private Sub FillCheck_Label(ByVal lbl As Label, ByVal chkMaxRow As CheckBox)
 
@@ -83,7 +83,7 @@ Partial Public Class FormNoINC
                 dr = objDs_FormINC.Tables(Table4).Select("TAG = '" & lbl.Tag & "'")
 
                 If dr.Length > 0 Then
-                    If CDbl(objBLL.Data_FormINC.DataInput) = 1 Then
+                    If IsNull(dr(0)(Nilai), "") = 1 Then
                         chkMaxRow.Checked = True
                     Else
                         chkMaxRow.Checked = False
@@ -481,17 +481,23 @@ Partial Public Class FormNoINC
         Const DS As Char = Chr(0)
 
         Dim xfaReader As New iTextSharp.text.pdf.PdfReader(TemplatePdf)
-        ' The final True opens the stamper in append mode, so the changes are written as an
-        ' incremental update after the template's original bytes.
-        Dim xfaStamper As New iTextSharp.text.pdf.PdfStamper(xfaReader, New IO.FileStream(NewFilePDF, IO.FileMode.Create), DS, True)
-        Dim xfaAcroFields As iTextSharp.text.pdf.AcroFields = xfaStamper.AcroFields
-        Dim xfaData As iTextSharp.text.pdf.XfaForm = xfaAcroFields.Xfa
-        xfaData.FillXfaForm(strXfaData)
-        xfaStamper.FormFlattening = True
-        ' The stamper is closed first, because closing it writes the output and closes the
-        ' FileStream it was given; the reader is closed after it.
-        xfaStamper.Close()
-        xfaReader.Close()
+        Dim xfaStream As IO.FileStream = Nothing
+        Try
+            xfaStream = New IO.FileStream(NewFilePDF, IO.FileMode.Create)
+            ' The final False opens the stamper in normal mode, so the whole document is rewritten
+            ' and the fields can be flattened.
+            Dim xfaStamper As New iTextSharp.text.pdf.PdfStamper(xfaReader, xfaStream, DS, False)
+            Dim xfaAcroFields As iTextSharp.text.pdf.AcroFields = xfaStamper.AcroFields
+            Dim xfaData As iTextSharp.text.pdf.XfaForm = xfaAcroFields.Xfa
+            xfaData.FillXfaForm(strXfaData)
+            xfaStamper.FormFlattening = True
+            ' The stamper is closed first, because closing it writes the output and closes the
+            ' FileStream it was given; the reader is closed after it.
+            xfaStamper.Close()
+        Finally
+            If xfaStream IsNot Nothing Then xfaStream.Close()
+            xfaReader.Close()
+        End Try
     End Sub
 
 End Class
