@@ -42,10 +42,11 @@ Public Class FormSHEX_10
     ''' </summary>
     Dim fname As String
     ''' <summary>
-    ''' Set by CheckDate to 19 plus the number of filled rows, and used by export_shareholder_report
-    ''' as its upper row bound.
+    ''' Set by CheckDate to 15 plus the number of filled rows, one past the last filled row, and used
+    ''' by export_shareholder_report as its upper row bound.
     ''' </summary>
     Dim srnmax As Integer
+    Dim exportFailed As Boolean
     ''' <summary>
     ''' Result of GetData. OpenDoc reads its "dataSH10" table and does nothing if that table is
     ''' missing.
@@ -281,17 +282,18 @@ Public Class FormSHEX_10
     End Sub
 
     ''' <summary>
-    ''' Reads sheet rows 1 through srnmax into oBLLData.Data_From_SH_10 and calls AddFrom_SH10 once
-    ''' per row. Preconditions: mysheet is set, oBLLData is created and srnmax comes from CheckDate,
-    ''' all of which btn_save_Click arranges in that order. Each row has its own empty Catch: a row
-    ''' whose conversion throws gets no AddFrom_SH10 call, and the loop moves on to the next row.
+    ''' Reads sheet rows 15 through srnmax - 1 into oBLLData.Data_From_SH_10 and calls AddFrom_SH10
+    ''' once per row. Preconditions: mysheet is set, oBLLData is created and srnmax comes from
+    ''' CheckDate, all of which btn_save_Click arranges in that order. A row whose conversion throws
+    ''' gets no AddFrom_SH10 call; its record number is shown, exportFailed is set and the loop stops.
     ''' </summary>
     Private Sub export_shareholder_report()
 
         Dim j As Integer
 
+        exportFailed = False
         Try
-            For J = 1 To srnmax
+            For J = 15 To srnmax - 1
                 Try
                     oBLLData.Data_From_SH_10.Id = CLng(CheckNull(mysheet("Id" & CStr(J)).Value, "A"))
                     If CheckNull(mysheet("B" & CStr(J)).Value, "R").Trim.Length > 0 Then
@@ -365,7 +367,9 @@ Public Class FormSHEX_10
 
 
                 Catch ex As Exception
-
+                    exportFailed = True
+                    MessageBox.Show(ex.Message & " " & CStr(J - 14), MSG26, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit For
                 End Try
             Next
 
@@ -531,6 +535,12 @@ Public Class FormSHEX_10
                     j = j + 1
                 Next
 
+                Dim lastUsed As Integer = mysheet.UsedRange.Row + mysheet.UsedRange.Rows.Count - 1
+                If lastUsed >= j Then
+                    mysheet.Range("A" & CStr(j), "V" & CStr(lastUsed)).ClearContents()
+                    mysheet.Range("ID" & CStr(j), "ID" & CStr(lastUsed)).ClearContents()
+                End If
+
                 ' Releases the wrappers. The fields are then set to Nothing so that later methods
                 ' fetch the sheet again from ActiveDocument.
                 Marshal.ReleaseComObject(CType(myDoc, Object))
@@ -649,6 +659,8 @@ Public Class FormSHEX_10
 
                 fileSHEX_0.Save(Application.StartupPath & "\" & fname & ".xls", False)
                 System.IO.File.Copy((Application.StartupPath & "\" & fname & ".xls"), svDg.FileName, True)
+                ' The framer may keep the saved file open; then it stays, and the export still succeeds.
+                Try : System.IO.File.Delete(Application.StartupPath & "\" & fname & ".xls") : Catch : End Try
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
@@ -754,7 +766,10 @@ Public Class FormSHEX_10
 
             ' A result greater than 0 is treated as success; anything else shows the database
             ' error.
-            If oBLLData.Insert(fno, oBrasatiaException) > 0 Then
+            If exportFailed Then
+                Me.objwait.Close()
+                Application.DoEvents()
+            ElseIf oBLLData.Insert(fno, oBrasatiaException) > 0 Then
                 GetData()
                 OpenDoc()
                 Me.objwait.Close()
@@ -919,6 +934,10 @@ Public Class FormSHEX_10
                 Dim sp As DialogResult
 
                 sp = MessageBox.Show(MSG303, MSG26, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                Me.objwait.Close()
+                Application.DoEvents()
+                MessageBox.Show(oBrasatiaException.DatabaseError, MSG26, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Else
@@ -993,11 +1012,11 @@ Public Class FormSHEX_10
         Dim firstDate2 As Date
         Dim scheckdate As Boolean = False
         Dim y As Integer
-        Const l As Integer = 19
+        Const l As Integer = 15
 
 
-        ' srnmax starts at 19 and gains one per filled row. With rows 15 to 17 filled it reaches
-        ' 22, and row 18 ends the scan. The row number shown in the messages is srnmax - 15.
+        ' srnmax starts at 15 and gains one per filled row. With rows 15 to 17 filled it reaches
+        ' 18, and row 18 ends the scan. The row number shown in the messages is srnmax - 15.
         srnmax = l
 
         y = 15
@@ -1010,7 +1029,7 @@ Public Class FormSHEX_10
                 srnmax = srnmax + 1
 
 
-                If CheckNull(mysheet("B" & CStr(J)).Value, "R").Trim.Length = -2146826246 Then
+                If TypeOf mysheet("B" & CStr(J)).Value Is Integer AndAlso CInt(mysheet("B" & CStr(J)).Value) = -2146826246 Then
 
                     MessageBox.Show(MSG304 & CStr(J - 14), MSG26, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Dim so As Object = mysheet("B" & CStr(J)).Select
@@ -1154,9 +1173,10 @@ Public Class FormSHEX_10
 
                 Try
                     ' G is non-blank on this path, so this rule runs only when B or C is empty.
-                    ' firstDate1 and firstDate2 are declared outside the loop, so a date missing
-                    ' in this row keeps the value from an earlier row, or the Date default on the
-                    ' first filled row.
+                    ' firstDate1 and firstDate2 are reset for each row, so a date missing in this
+                    ' row leaves the Date default.
+                    firstDate1 = Nothing
+                    firstDate2 = Nothing
                     If (mysheet("B" & CStr(J)).Value Is Nothing) = True Or (mysheet("C" & CStr(J)).Value Is Nothing) = True Or (mysheet("G" & CStr(J)).Value Is Nothing) = True Then
 
                         If CheckNull(mysheet("G" & CStr(J)).Value, "R").Trim.Length > 0 Then
@@ -1366,7 +1386,7 @@ Public Class FormSHEX_10
 
                 End Try
             Else
-                ' The first blank G ends the scan. If no filled row was seen, srnmax is still 19
+                ' The first blank G ends the scan. If no filled row was seen, srnmax is still 15
                 ' and the function returns False without a message, so btn_save_Click saves
                 ' nothing.
                 If srnmax <= l Then
