@@ -173,7 +173,6 @@ Partial Class FormSH_3
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label6)
-        Me.GroupBox5.Controls.Add(Me.btn_OK)
         Me.GroupBox5.Controls.Add(Me.Label4)
         Me.GroupBox5.Controls.Add(Me.dtp_Dated)
         Me.GroupBox5.Controls.Add(Me.Label5)
@@ -575,6 +574,7 @@ Partial Class FormSH_3
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1041, 748)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btn_OK)
         Me.Controls.Add(Me.grd__reg_FormSH2)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.btn_NView)
