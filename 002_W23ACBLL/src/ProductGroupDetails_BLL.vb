@@ -105,8 +105,6 @@ Public Class ProductGroupDetails_BLL
         Try
             objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
             Insert = objDALC_GetProductDetails.ProductGroupDetails_Insert(Data_ProductGroupDetailsList, webexception, Compid)
-            objDALC_GetProductDetails.Dispose()
-            objDALC_GetProductDetails = Nothing
         Catch ex As SocketException
             ' If the connection dialog answers OK, an exit dialog follows: Yes sets Result to
             ' Cancel and returns, and any other answer calls ExitApplication.
@@ -122,6 +120,9 @@ Public Class ProductGroupDetails_BLL
 
         Catch ex As Exception
             ShowMessageError(ex, constMessageInsertFailed)
+        Finally
+            If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+            objDALC_GetProductDetails = Nothing
         End Try
     End Function
 
@@ -173,8 +174,6 @@ Public Class ProductGroupDetails_BLL
         Try
             objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
             Delete = objDALC_GetProductDetails.ProductGroupDetails_Delete(Id, Webexeption, CompId)
-            objDALC_GetProductDetails.Dispose()
-            objDALC_GetProductDetails = Nothing
         Catch ex As SocketException
             Result = ShowMessageSrvConn()
             If Result = DialogResult.OK Then
@@ -189,6 +188,9 @@ Public Class ProductGroupDetails_BLL
         Catch ex As Exception
             ' The error dialog's answer is stored in Result.
             Result = ShowMessageError(ex, constMessageDeleteFailed)
+        Finally
+            If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+            objDALC_GetProductDetails = Nothing
         End Try
     End Function
 
@@ -270,8 +272,6 @@ Public Class ProductGroupDetails_BLL
             objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
             InsertProductGroupdetailAudit = objDALC_GetProductDetails.ProductGroupDetails_InsertProductGroupdetailAudit(Data_ProductGroupdetailAuditList,
             webexception, Compid)
-            objDALC_GetProductDetails.Dispose()
-            objDALC_GetProductDetails = Nothing
         Catch ex As SocketException
             Result = ShowMessageSrvConn()
             If Result = DialogResult.OK Then
@@ -285,6 +285,9 @@ Public Class ProductGroupDetails_BLL
 
         Catch ex As Exception
             Result = ShowMessageError(ex, constMessageInsertFailed)
+        Finally
+            If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+            objDALC_GetProductDetails = Nothing
         End Try
 
     End Function
@@ -333,8 +336,6 @@ Public Class ProductGroupDetails_BLL
         Try
             objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
             DeleteProducts = objDALC_GetProductDetails.ProductGroupDetails_DeleteProducts(Webex, Pro_ID, CompId)
-            objDALC_GetProductDetails.Dispose()
-            objDALC_GetProductDetails = Nothing
         Catch ex As SocketException
             Result = ShowMessageSrvConn()
             If Result = DialogResult.OK Then
@@ -348,6 +349,9 @@ Public Class ProductGroupDetails_BLL
 
         Catch ex As Exception
             ShowMessageError(ex, constMessageDeleteFailed)
+        Finally
+            If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+            objDALC_GetProductDetails = Nothing
         End Try
     End Function
 
@@ -366,8 +370,6 @@ Public Class ProductGroupDetails_BLL
             objDALC_GetProductDetails = New W23ACDALC.GetRemotClassObject
             InsertComplainceQtInfo = objDALC_GetProductDetails.CpmlQntty__Insert(Data_ComplianceQnttyInfoList,
             webexception, Compid)
-            objDALC_GetProductDetails.Dispose()
-            objDALC_GetProductDetails = Nothing
         Catch ex As SocketException
             Result = ShowMessageSrvConn()
             If Result = DialogResult.OK Then
@@ -381,6 +383,9 @@ Public Class ProductGroupDetails_BLL
 
         Catch ex As Exception
             Result = ShowMessageError(ex, constMessageInsertFailed)
+        Finally
+            If objDALC_GetProductDetails IsNot Nothing Then objDALC_GetProductDetails.Dispose()
+            objDALC_GetProductDetails = Nothing
         End Try
 
     End Function
