@@ -429,7 +429,7 @@ Partial Public Class WordUtility_BLL
     ''' this first and deletes only when it returns False.
     ''' </summary>
     Public Function CheckResolutionMasterInUse(ByVal Id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
-        Dim iRetValue As Boolean
+        Dim iRetValue As Boolean = True
         Do
             Try
                 objGetRemotClassObject = New GetRemotClassObject
@@ -623,12 +623,12 @@ Partial Public Class WordUtility_BLL
     ''' on this flag to decide whether to delete at all.
     ''' </summary>
     Public Function CheckResolutionTypeInUse(ByVal Id As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
-        Dim iRetValue As Boolean
+        Dim iRetValue As Boolean = True
         Do
             Try
                 objGetRemotClassObject = New GetRemotClassObject
                 ' The data-layer result is used as the method's answer unchanged; when no attempt
-                ' completes, the answer stays False.
+                ' completes, the answer stays True, so the type is not deleted unchecked.
                 iRetValue = objGetRemotClassObject.WordUtility_DALC_CheckResolutionTypeInUse(Id, webexception)
                 Exit Do
             Catch ex As SocketException
