@@ -25,6 +25,24 @@ Namespace XmlImport
             Assert.Equal(0L, CLng(auditors.Rows(1)(3)))
             Assert.Equal(2, Rows("SELECT s.SRN FROM tblAuditorSRN s JOIN AuditorMaster a ON a.id = s.AuditorMasId").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub AOC4ImportWithoutQualificationsSavesItsIndicators()
+            StartMcaHost()
+            ' A filing whose auditor made no qualifications: no qualification details.
+            Dim doc = Global.System.Xml.Linq.XDocument.Load(Fixture("AOC4.xml"))
+            doc.Descendants("AuditorQualificationDetails").Remove()
+            doc.Descendants("AuditorQualificationIndicator").Single().Value = "false"
+            doc.Save(Path.Combine(m_Folder, "NoQualifications.xml"))
+            Dim objImport As New ClsImportMultiXMLFormAoc4
+            GetType(ClsImportMultiXMLFormAoc4).GetField("tempSourceFolder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(objImport, Path.Combine(m_Folder, "aoc_4.xml"))
+            m_PickFile = Path.Combine(m_Folder, "NoQualifications.xml")
+            objImport.ImportSingle_MGT7_Aoc4()
+            Pump(300)
+            Dim saved = Rows("SELECT Data FROM tblGeneralInfo WHERE Elementname = 'AuditorQualificationIndicator'")
+            Assert.True(saved.Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Equal("0", CStr(saved.Rows(0)(0)))
+        End Sub
         ' A control of the screen by its field name (its designer gives the controls no names).
         Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal name As String) As T
             Return DirectCast(frm.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(frm), T)
