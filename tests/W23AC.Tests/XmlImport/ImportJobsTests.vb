@@ -70,6 +70,16 @@ Namespace XmlImport
         End Sub
 
         <Fact>
+        Public Sub FinancialStatementWithoutLastAgmDateStillMakesTheCompany()
+            StartMcaHost()
+            ' A company that has held no AGM yet: the file has no last AGM date.
+            File.WriteAllText(Path.Combine(m_Folder, "FinancialStatement.xml"), File.ReadAllText(Fixture("FinancialStatement.xml")).Replace("<LastAgmDate>20230930</LastAgmDate>", ""))
+            ImportMany(Path.Combine(m_Folder, "FinancialStatement.xml"))
+            Assert.True(Rows("SELECT Id FROM tblCompanyMaster WHERE CompanyCIN = 'U72200MH2009PTC191234'").Rows.Count = 1, String.Join("|", m_Messages))
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)())
+        End Sub
+
+        <Fact>
         Public Sub Form23ACManyFilesImportSavesEachFilesValuesAndMovesTheOthers()
             ' The chosen folder: a zipped warehouse file, and a file that is no zip.
             Dim folder As String = Path.Combine(m_Folder, "Many")
