@@ -123,6 +123,18 @@ Namespace Registers
             Next
         End Sub
         <Fact>
+        Public Sub AuditCommitteeMinutesAreWrittenFromTheirTemplate()
+            ' princhg's audit committee minutes (ClsSh3) read their template from the RTF folder beside the program.
+            Dim templates = IO.Path.Combine(Application.StartupPath, "RTF")
+            IO.Directory.CreateDirectory(templates)
+            IO.File.WriteAllText(IO.Path.Combine(templates, "shmdetails4"), "{\rtf1 Minutes of the Audit Committee\par}")
+            Dim period = Function() New DateTimePicker With {.ShowCheckBox = True, .Checked = True}
+            Dim minutes = New ClsSh3(period(), period()).ReplaceRptInFrm("shmdetails4", "shmdetails4", "Pune", New DateTimePicker, "A Rao", "Director")
+            Dim printed = IO.File.ReadAllText(minutes)
+            IO.File.Delete(minutes)
+            Assert.Contains("Minutes of the Audit Committee", printed)
+        End Sub
+        <Fact>
         Public Sub ShareCertificateExcelLayoutFillsTheWorkbookFromTheSavedRows()
             Dim bll As New W23ACBLL.Form_SH2_BLL
             bll.Data_From_SH2.S_No = 1
