@@ -298,6 +298,20 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub AdditionalDetailsSavedTwiceAreUpdatedNotAddedAgain()
+            Query("insert into DirectorMast (FName, LName) values ('Ravi', 'Sharma')")
+            Dim frm As New DirectorMasterAddidtionldetails
+            frm.SendOption(0)
+            Open(frm)
+            Member(Of ComboBox)(frm, "cmbDirectorName").SelectedIndex = 1
+            Member(Of Control)(frm, "txtBirthplace").Text = "Pune"
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Member(Of Control)(frm, "txtBirthplace").Text = "Mumbai"
+            Member(Of Button)(frm, "btnSave").PerformClick()
+            Assert.Equal({"Mumbai"}, Query("select BirthPlace from DirecorAddDetail").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))))
+        End Sub
+
+        <Fact>
         Public Sub RegisterOfDirectorsListsTheStoredDirectors()
             Query("insert into DirectorMast (FName, LName, DIN) values ('Ravi', 'Sharma', '01234567')")
             Query("insert into DirectorMast (FName, LName) values ('Asha', 'Rao')")
