@@ -87,6 +87,26 @@ Namespace Meetings
             Assert.Equal("SAVE", Field(Of Button)(master, "btnSave").Text)
         End Sub
 
+        ' A committee double-clicked in the update list opens in the committee master for editing, not
+        ' as a blank new one. (The list is filled as its loader fills it: name shown, id in Tag.)
+        <Fact>
+        Public Sub CommitteeDoubleClickedInTheListOpensThatCommittee()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            Dim f As New CommiteeUpdate
+            f.Sendoption("CommiteemasMenu")
+            Shown(f)
+            Dim list = Field(Of ListView)(f, "listCommiteeMaster")
+            list.Items.Add("Audit Committee").Tag = 7
+            list.Items(0).Selected = True
+            GetType(ListView).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+            Application.DoEvents()
+            Dim master = main.MdiChildren.OfType(Of Frm_CommiteeMaster)().Single()
+            m_UnderTest.Add(master)
+            Assert.Equal(7, CInt(GetType(Frm_CommiteeMaster).GetField("CommEditId", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(master)))
+        End Sub
+
         ' The board-meeting screen lists the company's directors for attendance. (Saving stops at the
         ' board-meeting entities' hidden table names.)
         <Fact>
