@@ -47,5 +47,19 @@ Namespace EForms1
             Assert.DoesNotContain(Messages, Function(m) m.Contains("مطلوب") OrElse m.Contains("الاجمالي") OrElse m.Contains("Data Already Save."))
             Assert.Equal(0, Query("SELECT * FROM Form2_tbl2").Rows.Count)
         End Sub
+
+        ' In a second group of securities allotted other than for cash, a total nominal typed over a
+        ' count stays and is divided into the nominal per security.
+        <Fact>
+        Public Sub OtherThanCashTotalNominalTypedIsKeptAndDivided()
+            Dim frm As New frm_Form2_SecuritiesAllottedForOtherThanCash
+            frm.Sendoption(0, 0, False, 0)
+            frm.Show()
+            Pump()
+            Field(Of CheckBox)(frm, "chk_2_Othr_than_cash_Security").Checked = True
+            Field(Of TextBox)(frm, "txt_No_of_Securities_2").Text = "100"
+            Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text = "1000"
+            Assert.Equal("1000|10", Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text & "|" & Field(Of TextBox)(frm, "txt_Nominal_Per_Security_2").Text)
+        End Sub
     End Class
 End Namespace
