@@ -38,6 +38,8 @@ Namespace EForms2
             Dim saved = Rows("SELECT FYear, DataInput, ElementName FROM Form_MGT_15 WHERE DataInput = 'lblAnnualMe'")
             Assert.Equal(2023L, CLng(saved.Rows(0)("FYear")))
             Assert.Equal("Mumbai", saved.Rows(0)("ElementName"))
+            ' The AGM answer is saved once.
+            Assert.Equal(1, Rows("SELECT * FROM Form_MGT_15 WHERE DataInput = 'lblName'").Rows.Count)
             f.Close()
 
             Dim g As New FormMGT_15vb
