@@ -28,7 +28,12 @@ Namespace Registers
                            TypeIn(grid, row, 4, New Date(2026, 4, 10).ToString("d"))
                            TypeIn(grid, row, 7, amount)
                        End Sub
-            fill(0, "CH-1", "500000")
+            ' An amount that is no number (its key filter lets two points through) is marked, not saved.
+            fill(0, "CH-1", "5.00.0")
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM CHG_7").Rows.Count)
+            TypeIn(grid, 0, 7, "500000")
             Field(Of Button)(frm, "btn_save").PerformClick()
             Pump()
             Dim saved = Rows("SELECT * FROM CHG_7")
