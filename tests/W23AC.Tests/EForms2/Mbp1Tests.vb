@@ -96,6 +96,34 @@ Namespace EForms2
             For Each printed In {"Gamma LLP", "Beta Private Limited", "U12345MH2010PTC012345", "Director"}
                 Assert.Contains(printed, page)
             Next
+            ' Printed with none ticked, the user agreeing to both questions: a company without a shareholding
+            ' is ticked, named and printed with the others.
+            Using con As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(m_Folder, "DataBase", "CompositionLayer.mdb"))
+                con.Open()
+                Using cmd As New Mono.Data.Sqlite.SqliteCommand("UPDATE tbl_FormMBP1 SET Shareholding = '' WHERE NameOfCompany = 'Gamma LLP'", con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Member(Of Button)(g, "btn_GeneratePDF").PerformClick()
+            Pump()
+            pick = Application.OpenForms.OfType(Of FormMBP1_CompnyList)().Single()
+            m_UnderTest.Add(pick)
+            Dim all = IO.Path.Combine(m_Folder, "All")
+            IO.Directory.CreateDirectory(all)
+            closer.Stop()
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not m_UnderTest.Contains(x)).ToList()
+                                                Dim yes = d.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                                If d.Text = "Browse For Folder" Then XmlImport.XmlJobsTests.AnswerFileDialog(d, all) Else If yes IsNot Nothing Then yes.PerformClick() Else d.Close()
+                                            Next
+                                        End Sub
+                answer.Start()
+                Member(Of Button)(pick, "btn_Print").PerformClick()
+                Pump()
+            End Using
+            closer.Start()
+            Assert.Equal({"MBP 1-Beta Private Limited.pdf", "MBP 1-Gamma LLP.pdf"}, IO.Directory.GetFiles(all).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x))
             gg_MdiMain = Nothing
         End Sub
 
