@@ -12,6 +12,12 @@ Namespace EForms1
             Dim frm = Opened(Of frm_FormGNL2)()
             Field(Of TextBox)(frm, "tbxCodfisc").Text = "AAACA1234B"
             Field(Of TextBox)(frm, "tbxNomeRap").Text = "Annual return"
+            ' The signature is typed a key at a time and shows in capitals, in the order typed.
+            Dim signature = Field(Of TextBox)(frm, "txt_signature")
+            For Each key In "rao"
+                signature.SelectedText = key
+            Next
+            Assert.Equal("RAO", signature.Text)
             ' The filing's date, which the chooser lists it by (saved as yyyyMMdd).
             Dim dated = Field(Of DateTimePicker)(frm, "RadioButton2")
             dated.Value = New Date(2020, 6, 30)
