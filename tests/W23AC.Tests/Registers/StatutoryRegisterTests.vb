@@ -280,6 +280,14 @@ Namespace Registers
             Assert.Equal(20260801L, CLng(saved.Rows(0)("Date_on_which_the_Option_was_Exercised")))
         End Sub
         <Fact>
+        Public Sub SweatEquityRegisterSearchIsWhereAUserReachesItAndAsksForThePeriod()
+            Dim frm = Launch(Of FormSH_3)("SH_3ToolStripMenuItem")
+            Dim search = Member(Of Button)(frm, "btn_OK")
+            Assert.True(Reachable(search))
+            search.PerformClick()
+            Assert.Contains(Messages, Function(m) m.StartsWith(" فترة التحليل"))
+        End Sub
+        <Fact>
         Public Sub SweatEquityRegisterNumbersItsEntriesSavesThemAndListsThemOnReopen()
             ' SH-3 from its menu item, on an empty register.
             Dim start = Globalization.CultureInfo.CurrentCulture
