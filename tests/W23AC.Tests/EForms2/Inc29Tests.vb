@@ -31,6 +31,25 @@ Namespace EForms2
         End Sub
 
         <Fact>
+        Public Sub Inc29ShowsTheSavedOutcome5511WhenReopened()
+            Dim f = Open(New FormINC_29)
+            f.SendOption()
+            Pump()
+            Dim outcome = Field(Of WebControl.WebCombo)(f, "cmbmaindiv")
+            Dim picked = outcome.ItemData.IndexOf("5511")
+            outcome.SelectedIndex = picked
+            Field(Of RadioButton)(f, "rub_yes").Checked = True
+            Field(Of RadioButton)(f, "rub_wethN").Checked = True
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            f.Close()
+            Dim g = Open(New FormINC_29)
+            g.SendOption()
+            Pump()
+            Assert.Equal(picked, Field(Of WebControl.WebCombo)(g, "cmbmaindiv").SelectedIndex)
+        End Sub
+
+        <Fact>
         Public Sub ProposedNameSavesForTheYearAndShowsItWhenReopened()
             Dim f = Open(New FormINC29ParposedName)
             f.Sendoption()
