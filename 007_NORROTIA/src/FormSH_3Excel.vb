@@ -105,12 +105,20 @@ Public Class FormSH_3Excel
         waitForm = New frm_wait
         waitForm.Show()
         Application.DoEvents()
-        LoadMasterData()
-        load_getdataInExcel()
+        Dim loadError As String = Nothing
+        Try
+            LoadMasterData()
+            load_getdataInExcel()
+        Catch ex As Exception
+            loadError = ex.Message
+        End Try
         waitForm.Close()
         Application.DoEvents()
         waitForm.Dispose()
         Application.DoEvents()
+        If loadError IsNot Nothing Then
+            MessageBox.Show(loadError, UtilCls23AC.msgCaptionFnd, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     '/////////////////////////////////////////////////////////////////////////////////////////
     '/////////////////////////////////////////////////////////////////////////////////////////
@@ -229,7 +237,7 @@ Public Class FormSH_3Excel
                     ' reload.
                     If UtilCls23AC.NullToValue(xlBook.ActiveSheet.Range("F" & CStr(c)).Value, "T").Trim.Length > 0 Then
                         ' CDate parses the cell text and DateToNumber turns it into the stored
-                        ' number. Text that does not parse throws, which drops the whole row.
+                        ' number. Text that does not parse throws, which stops the save before Insert.
                         sh3Bll.Data_From_SH3.DatePassresoulation = Convert.ToInt64(WebControlCS.UtilHelper.DateToNumber(CDate(UtilCls23AC.NullToValue(xlSheet.Range("F" & CStr(c)).Value, "T"))))
                     Else
                         sh3Bll.Data_From_SH3.DatePassresoulation = 0
@@ -273,9 +281,11 @@ Public Class FormSH_3Excel
                     sh3Bll.AddFrom_SH3()
 
                 Catch ex As Exception
+                    Throw
                 End Try
             Next
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     '///////////////////////////////////////////////////////////////////////////////////////////////////
@@ -299,7 +309,12 @@ Public Class FormSH_3Excel
             Application.DoEvents()
             errObj = BrasatiaException.BrasatiaException.getNewObject()
             sh3Bll = New W23ACBLL.Form_SH3_BLL
-            Me.insert_rows()
+            Dim rowError As String = Nothing
+            Try
+                Me.insert_rows()
+            Catch ex As Exception
+                rowError = ex.Message
+            End Try
             ' The COM wrappers are released before Insert; load_getdataInExcel fetches its own
             ' afterwards.
             Marshal.ReleaseComObject(xlBook)
@@ -308,7 +323,11 @@ Public Class FormSH_3Excel
             xlSheet = Nothing
             ' A return above 0 counts as success. Otherwise errObj.DatabaseError is shown and the
             ' sheet keeps the user's edits.
-            If sh3Bll.Insert(UtilCls23AC.presentSherka, errObj) > 0 Then
+            If rowError IsNot Nothing Then
+                waitForm.Close()
+                Application.DoEvents()
+                MessageBox.Show(rowError, UtilCls23AC.msgCaptionFnd, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ElseIf sh3Bll.Insert(UtilCls23AC.presentSherka, errObj) > 0 Then
                 ' Reloading writes the fetched records back from row 2, including their ids in
                 ' column B.
                 LoadMasterData()
@@ -322,6 +341,11 @@ Public Class FormSH_3Excel
                 Dim resp As System.Windows.Forms.DialogResult
                 resp = MessageBox.Show(errObj.DatabaseError, UtilCls23AC.msgCaptionFnd, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+        Else
+            Marshal.ReleaseComObject(xlBook)
+            Marshal.ReleaseComObject(xlSheet)
+            xlBook = Nothing
+            xlSheet = Nothing
         End If
         '----- 
         sh3Bll = Nothing
@@ -333,8 +357,8 @@ Public Class FormSH_3Excel
     ''' <summary>
     ''' Writes each row of dsData's "T" table into the sheet from row 2 down. Column A gets the
     ''' running number grc - 1 (sheet row 4 shows 3), C to V get the fields, and B gets the id last.
-    ''' Nothing is written when dsData or the table is missing, and rows below the last record are
-    ''' left as they are.
+    ''' Nothing is written when dsData or the table is missing; otherwise cells A to V below the
+    ''' last record are cleared.
     ''' </summary>
     Private Sub load_getdataInExcel()
         Dim grc As Integer
@@ -426,6 +450,7 @@ Public Class FormSH_3Excel
 
                     grc = grc + 1
                 Next
+                xlSheet.Range("A" & CStr(grc) & ":V" & CStr(xlSheet.Rows.Count)).ClearContents()
 
                 ' The wrappers are released only when the table was found; the fields are cleared
                 ' below in either case.
@@ -455,8 +480,8 @@ Public Class FormSH_3Excel
         Check_date = True
         ' The values are stored before the ticks are checked, so a rejected check still changes
         ' dtTo and dtFrom, which newform passes on.
-        dtTo = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(Me.dtp_Dated.Value))
-        dtFrom = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(Me.dtp_from.Value))
+        dtTo = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(Me.dtp_from.Value))
+        dtFrom = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(Me.dtp_Dated.Value))
         If Me.dtp_Dated.Checked = False Then
             Dim resp As System.Windows.Forms.DialogResult
             resp = MessageBox.Show("سياسة التحقق من نظام التوثيق يجب كتابة تاريخ الاحداث منذ", "تحقق من التاريخ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -485,7 +510,8 @@ Public Class FormSH_3Excel
     End Function
     ''' <summary>
     ''' Validates the sheet before saving and sets rowCount. Rows are read from row 2 down; a row
-    ''' counts as data while its F cell is non-blank, and the first blank F ends the scan. Each data
+    ''' counts as data while its F or D cell is non-blank, and the first row with both blank ends
+    ''' the scan. Each data
     ''' row is checked for required columns, date and number formats and date order. On the first
     ''' problem it shows a message, selects the cell and returns False; it returns True only if at
     ''' least one data row was found and no check reported a problem.
@@ -497,10 +523,10 @@ Public Class FormSH_3Excel
         Dim dateSecond As Date
         '--------------------------------------------------------------
         rowCount = 1
-        ' Although the bound is every row of the sheet, the loop leaves at the first blank F. For
-        ' example, data in rows 2 to 4 stops at row 5 with rowCount 4.
+        ' Although the bound is every row of the sheet, the loop leaves at the first row whose F
+        ' and D are both blank. For example, data in rows 2 to 4 stops at row 5 with rowCount 4.
         For rdrow = 2 To Me.xlSheet.Rows.Count Step 1
-            If UtilCls23AC.NullToValue(xlSheet.Range("F" & CStr(rdrow)).Value, "T").Trim.Length > 0 Then
+            If UtilCls23AC.NullToValue(xlSheet.Range("F" & CStr(rdrow)).Value, "T").Trim.Length > 0 OrElse UtilCls23AC.NullToValue(xlSheet.Range("D" & CStr(rdrow)).Value, "T").Trim.Length > 0 Then
                 ' rowCount - 1 is the data row's ordinal used in the messages: sheet row 4 reports
                 ' 3, matching the number load_getdataInExcel writes in column A.
                 rowCount = rowCount + 1
@@ -714,7 +740,7 @@ Public Class FormSH_3Excel
                     Exit Function
                 End If
             Else
-                ' A blank F in row 2 leaves rowCount at 1, so the function returns False without
+                ' Row 2 with F and D blank leaves rowCount at 1, so the function returns False without
                 ' any message and the save does nothing.
                 If rowCount <= 1 Then
                     Exit Function
@@ -742,6 +768,10 @@ Public Class FormSH_3Excel
                 namerand = System.Guid.NewGuid.ToString
                 docFramer.Save(System.Windows.Forms.Application.StartupPath + "\temp\" + namerand + ".xls", True)
                 System.IO.File.Copy(System.Windows.Forms.Application.StartupPath + "\temp\" + namerand + ".xls", c1.FileName, True)
+                Try
+                    System.IO.File.Delete(System.Windows.Forms.Application.StartupPath + "\temp\" + namerand + ".xls")
+                Catch ex As Exception
+                End Try
             Catch ex As Exception
                 Dim resa As System.Windows.Forms.DialogResult
                 resa = MessageBox.Show(ex.Message)
@@ -842,6 +872,10 @@ Public Class FormSH_3Excel
                 Dim response As System.Windows.Forms.DialogResult
                 response = MessageBox.Show("حذفت السجلات بنجاح ", UtilCls23AC.msgCaptionFnd, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+            Else
+                waitForm.Close()
+                Application.DoEvents()
+                MessageBox.Show(errObj.DatabaseError, UtilCls23AC.msgCaptionFnd, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             Me.delete_row()
