@@ -352,7 +352,7 @@ Public Class FormSH_6
     ''' <summary>
     ''' Deletes the row whose index is in Fname, meaning the last clicked row, not the row under the
     ''' context-menu click. Rows with an ID of 0 or less are skipped without a message, and any
-    ''' exception is swallowed.
+    ''' exception is reported to the user.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
         If MessageBox.Show("Are you sure you want to delete this record ?", DialogTitle.DlgCaptionConfirm, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -382,7 +382,7 @@ Public Class FormSH_6
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             _frmwait.Dispose()
             Application.DoEvents()
@@ -393,7 +393,7 @@ Public Class FormSH_6
     ''' <summary>
     ''' DoWork runs on a pool thread, so InvokeRequired is normally true and Invoke blocks the
     ''' worker until the UI-thread load finishes. The BeginInvoke branch only queues the load.
-    ''' Exceptions from the load are swallowed.
+    ''' Exceptions from the load close the wait form and are shown to the user.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -410,7 +410,10 @@ Public Class FormSH_6
             End If
 
         Catch ex As Exception
-
+            Me.Invoke(New di(Sub()
+                                 If _frmwait IsNot Nothing Then _frmwait.Close()
+                                 MessageBox.Show(ex.Message, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                             End Sub))
         End Try
     End Sub
 
@@ -486,10 +489,11 @@ Public Class FormSH_6
                     End If
                 End If
             End If
-            ' Runs only when leaving column 11, with cells 9 and 10 non-empty. It compares CLng of
+            ' Runs only when leaving column 11, with cells 9 and 10 non-empty and cells 10 and 11
+            ' numeric. It compares CLng of
             ' cell 10 with CLng of cell 11 and cancels the edit when cell 10 is smaller.
             If e.ColumnIndex = 11 Then
-                If IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(9).Value, "").Trim.Length > 0 And IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(10).Value, "").Trim.Length > 0 Then
+                If IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(9).Value, "").Trim.Length > 0 And IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(10).Value, "").Trim.Length > 0 And IsNumeric(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(10).Value) And IsNumeric(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(11).Value) Then
                     Dim numOption As Long = CLng(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(10).Value)
                     Dim numOpUsed As Long = CLng(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(11).Value)
                     If numOption < numOpUsed Then
@@ -533,9 +537,9 @@ Public Class FormSH_6
             End If
 
 
-            ' The guard tests cells 8 and 11, while the comparison uses cells 9 and 11; for
-            ' example, 100 in cell 9 and 150 in cell 11 marks both cells red.
-            If (Convert.ToString(grd__reg_FormSH2.Rows(n).Cells(8).Value).Trim.Length > 0 And Convert.ToString(grd__reg_FormSH2.Rows(n).Cells(11).Value).Trim.Length > 0) Then
+            ' The guard and the comparison both use cells 9 and 11, compared only when both are
+            ' numeric; for example, 100 in cell 9 and 150 in cell 11 marks both cells red.
+            If (Convert.ToString(grd__reg_FormSH2.Rows(n).Cells(9).Value).Trim.Length > 0 And Convert.ToString(grd__reg_FormSH2.Rows(n).Cells(11).Value).Trim.Length > 0) And IsNumeric(grd__reg_FormSH2.Rows(n).Cells(9).Value) And IsNumeric(grd__reg_FormSH2.Rows(n).Cells(11).Value) Then
                 Dim numOption As Long
                 Dim numOpUsed As Long
                 numOption = CType(grd__reg_FormSH2.Rows(n).Cells(9).Value, Long)
@@ -630,15 +634,15 @@ Public Class FormSH_6
 
     ''' <summary>
     ''' Both pickers must be checked, and the Last Date is tested first. A range of a single day is
-    ''' allowed; a last date one day before the first date is refused. The field values set here are
-    ''' overwritten crosswise by LoadMasterData during the load that follows.
+    ''' allowed; a last date one day before the first date is refused. The field values are set here
+    ''' in LoadMasterData's crossed order, so a refused range still goes to View the right way round.
     ''' </summary>
     Private Function ValidationDate() As Boolean
         Dim result As Boolean
         result = True
 
-        _dt_from = CType(DateToNumber(dtp_from.Value), Integer)
-        _dtt_to = CType(DateToNumber(dtp_Dated.Value), Integer)
+        _dt_from = CType(DateToNumber(dtp_Dated.Value), Integer)
+        _dtt_to = CType(DateToNumber(dtp_from.Value), Integer)
         If dtp_Dated.Checked = False Then
             Dim _result As System.Windows.Forms.DialogResult
             _result = MessageBox.Show("Please choose the last date to export the form Sh6  ", "Ledgerline Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
