@@ -141,8 +141,8 @@ Public Class FormSH_6_Excel
     ''' <summary>
     ''' Works out the period from the pickers and fetches the register for the current company. The
     ''' period is used only when both pickers are checked; otherwise FromDate and ToDate are both
-    ''' set to 0. GetData_Form_SH6 takes ToDate first and FromDate second. If anything throws, the
-    ''' error is dropped and dtsheet_sh2 keeps what it held before.
+    ''' set to 0. GetData_Form_SH6 takes FromDate first and ToDate second. If anything throws, the
+    ''' error message is shown and dtsheet_sh2 keeps what it held before.
     ''' </summary>
     Public Sub LoadMasterData()
         Try
@@ -156,12 +156,13 @@ Public Class FormSH_6_Excel
             End If
 
 
-            dtsheet_sh2 = sh6_Bll.GetData_Form_SH6(ToDate, FromDate, W23ACEntity.cControl.CompanyID)
+            dtsheet_sh2 = sh6_Bll.GetData_Form_SH6(FromDate, ToDate, W23ACEntity.cControl.CompanyID)
 
             ' The BLL object is used for this one fetch only; the save and delete paths each
             ' create their own.
             sh6_Bll = Nothing
         Catch ex As Exception
+            MessageBox.Show(ex.Message, cResource.cMsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -265,14 +266,20 @@ Public Class FormSH_6_Excel
     ''' Stages every sheet row from 2000 through row for saving: each row fills
     ''' sh6_Bll.Data_From_SH6 and calls AddFrom_SH6, and btn_save_Click then sends them all with one
     ''' Insert. It needs InsertValidate to have set row, a new sh6_Bll, and ws and wb fetched. It
-    ''' assumes the filled rows are contiguous from row 2000.
+    ''' assumes the filled rows are contiguous from row 2000; a row with no cell filled (the one
+    ''' after the last) is not staged.
     ''' </summary>
     Private Sub GetDataFromExcel()
         Try
             For j As Integer = 2000 To row
+                Dim blankRow As Boolean = True
+                For Each col As String In New String() {"a", "e", "f", "g", "h", "i", "m", "n", "p", "q", "r", "s", "t", "u", "v", "x"}
+                    If catc_excel_rowEx(ws.Range(col & CStr(j)).Value, "Detail1").Length > 0 Then blankRow = False
+                Next
+                If blankRow Then Continue For
 
-                ' Each row has its own Try, so a row whose cell conversion throws is skipped and
-                ' the remaining rows are still staged.
+                ' Each row has its own Try, so a row whose cell conversion throws stops the
+                ' staging with an error that names that row.
                 Try
                     ' Column a holds the database Id that Map_Data wrote; the column letters here
                     ' match the ones Map_Data writes, so a loaded row can be saved back.
@@ -312,11 +319,13 @@ Public Class FormSH_6_Excel
                     sh6_Bll.AddFrom_SH6()
 
                 Catch ex As Exception
+                    Throw New Exception("Row " & CStr(j - 1999) & ": " & ex.Message, ex)
                 End Try
 
 
             Next
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -344,7 +353,16 @@ Public Class FormSH_6_Excel
             Application.DoEvents()
             BrasatiaException = Global.BrasatiaException.BrasatiaException.getNewObject
             sh6_Bll = New Form_SH6_BLL
-            GetDataFromExcel()
+            Try
+                GetDataFromExcel()
+            Catch ex As Exception
+                f_wait.Close()
+                Application.DoEvents()
+                MessageBox.Show(ex.Message, cResource.cMsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                sh6_Bll = Nothing
+                f_wait.Dispose()
+                Exit Sub
+            End Try
             ' The sheet handles are released before the database call; Map_Data fetches fresh ones
             ' for the reload.
             System.Runtime.InteropServices.Marshal.ReleaseComObject(wb)
@@ -378,7 +396,7 @@ Public Class FormSH_6_Excel
     ''' <summary>
     ''' Writes the "Non_variation" rows into the sheet, one record per sheet row from 2000 down;
     ''' other tables in the data set are ignored. For example, the third record goes to row 2002,
-    ''' and column c there gets "2" (i - 2000). Rows beyond the last record are left as they were. A
+    ''' and column c there gets "2" (i - 2000). Rows from the previous load beyond the last record have their written columns cleared. A
     ''' record whose write throws is skipped, but i still moves on, so its sheet row stays blank and
     ''' the following records keep their positions.
     ''' </summary>
@@ -438,6 +456,12 @@ Public Class FormSH_6_Excel
                     End Try
                     i += 1
                 Next
+                For k As Integer = i To lastRow - 1
+                    For Each col As String In New String() {"a", "c", "e", "f", "g", "h", "i", "m", "n", "p", "q", "r", "s", "t", "u", "v", "x"}
+                        ws.Range(col & CStr(k)).Value = ""
+                    Next
+                Next
+                lastRow = i
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(wb)
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(ws)
             End If
@@ -617,6 +641,10 @@ Public Class FormSH_6_Excel
                 Dim asb As String = Guid.NewGuid.ToString
                 FramerControlItem.Save(Application.StartupPath & "\sh_tempSix" & asb & ".xls", True, Type.Missing, Type.Missing)
                 File.Copy(Application.StartupPath & "\sh_tempSix" & asb & ".xls", fluDataSource.FileName, True)
+                Try
+                    File.Delete(Application.StartupPath & "\sh_tempSix" & asb & ".xls")
+                Catch ex As Exception
+                End Try
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -735,6 +763,10 @@ Public Class FormSH_6_Excel
 
                 Dim result As DialogResult = MessageBox.Show("Delete Data Success", cResource.cMsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+            Else
+                f_wait.Close()
+                Application.DoEvents()
+                MessageBox.Show(BrasatiaException.DatabaseError, cResource.cMsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Else
@@ -793,8 +825,8 @@ Public Class FormSH_6_Excel
         InsertValidate_Date = False
 
 
-        ToDate = Convert.ToInt32(UtilHelper.DateToNumber(dtp_from.Value))
-        FromDate = Convert.ToInt32(UtilHelper.DateToNumber(dtp_Dated.Value))
+        ToDate = Convert.ToInt32(UtilHelper.DateToNumber(dtp_Dated.Value))
+        FromDate = Convert.ToInt32(UtilHelper.DateToNumber(dtp_from.Value))
 
         If dtp_Dated.Checked = False Then
             Dim result As DialogResult = MessageBox.Show("Field Selection From not checked", "Inputing required", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -804,9 +836,9 @@ Public Class FormSH_6_Excel
             Dim result As DialogResult = MessageBox.Show("Field Selection To  not checked", "Inputing required", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
         End If
-        ' The order check runs only when DateDiff reports a year difference other than 0 between
-        ' the two pickers.
-        If DateDiff(DateInterval.Year, dtp_Dated.Value.Date, dtp_from.Value.Date) <> 0 Then
+        ' The order check runs only when DateDiff reports a year difference of 0 or more from
+        ' the end picker to the start picker.
+        If DateDiff(DateInterval.Year, dtp_Dated.Value.Date, dtp_from.Value.Date) >= 0 Then
             If (dtp_Dated.Value.Date() < dtp_from.Value.Date()) Then
                 MessageBox.Show("Start Date must Less than End Date", "Date", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Return False
