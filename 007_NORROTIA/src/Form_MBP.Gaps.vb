@@ -9,9 +9,9 @@ Partial Class Form_MBP
     End Property
     Private Sub InitOnceWithEventHandlers(ByVal p1 As Object)
     End Sub
-    ''' <summary>A stored value; Nothing, DBNull or blank gives 0 for "Integer" and "Numeric" and "" for other kinds.</summary>
+    ''' <summary>A stored value, as text for "String"; Nothing, DBNull or blank gives 0 for "Integer" and "Numeric" and "" for other kinds.</summary>
     Private Function getValue_checkNULL(ByVal value As Object, ByVal kind As String) As Object
         If value Is Nothing OrElse IsDBNull(value) OrElse (kind <> "String" AndAlso value.ToString.Trim = "") Then Return If(kind = "Integer" OrElse kind = "Numeric", CObj(0), CObj(""))
-        Return value
+        Return If(kind = "String", CObj(value.ToString), value)
     End Function
 End Class

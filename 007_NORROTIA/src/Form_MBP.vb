@@ -68,12 +68,20 @@ Public Class Form_MBP
         wait.Show()
         ' Pumps messages so the wait form paints before the blocking data call starts.
         Application.DoEvents()
-        Fill_grid()
-        save_click()
+        Dim loadError As Exception = Nothing
+        Try
+            Fill_grid()
+            save_click()
+        Catch ex As Exception
+            loadError = ex
+        End Try
         wait.Close()
         Application.DoEvents()
         wait.Dispose()
         Application.DoEvents()
+        If loadError IsNot Nothing Then
+            MessageBox.Show(loadError.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 #End Region
 
@@ -93,8 +101,8 @@ Public Class Form_MBP
             _Dt_to = 0
             _dt_from = 0
         End If
-        ' The "to" argument comes first here. Note that this method reads dtp_Dated into _Dt_to,
-        ' while _CheckDate reads the same picker into _dt_from.
+        ' The "to" argument comes first here. This method, like _CheckDate, reads dtp_Dated into
+        ' _Dt_to.
         Ds = B_MBP.GetData_Form_MBP(_Dt_to, _dt_from, ConnectionString)
         B_MBP = Nothing
     End Sub
@@ -253,8 +261,8 @@ Public Class Form_MBP
         ' handler. So the load only runs after Load returns, by which time the picker values below
         ' are already set.
         BackgroundWorker1.RunWorkerAsync()
-        ' The picker mapping matches _CheckDate: _Dt_to goes to dtp_from, which sits by the "To"
-        ' label, and _dt_from goes to dtp_Dated, which sits by the "From" label.
+        ' As sendoption stores them, _Dt_to (the end) goes to dtp_from, which sits by the "To"
+        ' label, and _dt_from (the start) goes to dtp_Dated, which sits by the "From" label.
         If _dt_from > 0 And _Dt_to > 0 Then
             dtp_from.Value = WebControlCS.UtilHelper.NumberToDate(_Dt_to)
             dtp_Dated.Value = WebControlCS.UtilHelper.NumberToDate(_dt_from)
@@ -516,10 +524,10 @@ Public Class Form_MBP
     ''' </summary>
     Private Function _CheckDate() As Boolean
         Dim b As Boolean = True
-        ' dtp_from sits beside the "To" label and dtp_Dated beside the "From" label, which is why
-        ' dtp_from feeds _Dt_to here.
-        _Dt_to = CInt(WebControlCS.UtilHelper.DateToNumber(dtp_from.Value))
-        _dt_from = CInt(WebControlCS.UtilHelper.DateToNumber(dtp_Dated.Value))
+        ' The same pairing as Fill_grid, so btn_ExcelView hands on the range the right way round
+        ' even when the check below fails.
+        _Dt_to = CInt(WebControlCS.UtilHelper.DateToNumber(dtp_Dated.Value))
+        _dt_from = CInt(WebControlCS.UtilHelper.DateToNumber(dtp_from.Value))
         If Not dtp_Dated.Checked Then
 
             Dim result1 As DialogResult
@@ -553,8 +561,9 @@ Public Class Form_MBP
 
 #Region "DeleteRowToolStripMenuItem"
     ''' <summary>
-    ''' Deletes one stored row by its database id and then reloads the grid. Any exception,
-    ''' including a bad _CurrRow, is swallowed.
+    ''' Deletes one stored row by its database id and then reloads the grid. A failed delete or
+    ''' reload closes the wait form and shows a message; other exceptions, including a bad
+    ''' _CurrRow, are swallowed.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
         Try
@@ -573,17 +582,23 @@ Public Class Form_MBP
 
                     ' On success the grid is rebuilt from the database, so the deleted row
                     ' disappears and the remaining rows are renumbered.
-                    If B_MBP.DeleteRec(RowId, ConnectionString, PTRE_Except) Then
-                        Fill_grid()
-                        save_click()
+                    Try
+                        If B_MBP.DeleteRec(RowId, ConnectionString, PTRE_Except) Then
+                            Fill_grid()
+                            save_click()
+                            wait.Close()
+                            Application.DoEvents()
+                            Dim result1 As DialogResult = MessageBox.Show("'تم حذف الصف بنجاح'", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Else
+                            wait.Close()
+                            Application.DoEvents()
+                            Dim result2 As DialogResult = MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End If
+                    Catch ex As Exception
                         wait.Close()
                         Application.DoEvents()
-                        Dim result1 As DialogResult = MessageBox.Show("'تم حذف الصف بنجاح'", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Else
-                        wait.Close()
-                        Application.DoEvents()
-                        Dim result2 As DialogResult = MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    End If
+                        Dim result3 As DialogResult = MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
 
                 End If
                 wait.Dispose()
@@ -644,7 +659,7 @@ Public Class Form_MBP
 
 #Region "CheckInsert"
     ''' <summary>
-    ''' Walks every row and applies date-order rules only to rows where at least one of cells 10,
+    ''' Walks every row and applies date-order rules only to rows where none of cells 10,
     ''' 11, 13 or 19 reads "null" after trimming and lowercasing. Each broken pair is painted red
     ''' and the result becomes False. The marks stay until CellValidating clears them.
     ''' </summary>
@@ -657,10 +672,10 @@ Public Class Form_MBP
             ' CDate in the checks below parses with the current culture. The dd/MM/yyyy text that
             ' save_click writes therefore reads back correctly only where the culture puts the day
             ' before the month.
-            If GetString(grd__reg_FormCHG4.Rows(i).Cells(10).Value).Trim.ToLower = "null" _
-                Or GetString(grd__reg_FormCHG4.Rows(i).Cells(11).Value).Trim.ToLower = "null" _
-                Or GetString(grd__reg_FormCHG4.Rows(i).Cells(13).Value).Trim.ToLower = "null" _
-                Or GetString(grd__reg_FormCHG4.Rows(i).Cells(19).Value).Trim.ToLower = "null" Then
+            If GetString(grd__reg_FormCHG4.Rows(i).Cells(10).Value).Trim.ToLower <> "null" _
+                And GetString(grd__reg_FormCHG4.Rows(i).Cells(11).Value).Trim.ToLower <> "null" _
+                And GetString(grd__reg_FormCHG4.Rows(i).Cells(13).Value).Trim.ToLower <> "null" _
+                And GetString(grd__reg_FormCHG4.Rows(i).Cells(19).Value).Trim.ToLower <> "null" Then
 
                 ' Rule: the resolution date (10) must not be before the transaction date (3). For
                 ' example, 10/05/2021 in cell 3 and 01/05/2021 in cell 10 turns both cells red.
@@ -857,8 +872,12 @@ Public Class Form_MBP
             ' The No. display number is sent as FlagN3 through a string-to-Double conversion.
             B_MBP.Data_From_MBP.FlagN3 = CDbl(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(1).Value, "String"))
             B_MBP.Data_From_MBP.Nature_Tras = CStr(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(2).Value, "String"))
-            ' The transaction date has no blank check, unlike cells 10, 11, 13 and 19.
-            B_MBP.Data_From_MBP.Date_Mur = CLng(WebControlCS.UtilHelper.DateToNumber(CDate(grd__reg_FormCHG4.Rows(i).Cells(3).Value)))
+            ' Like cells 10, 11, 13 and 19, a blank transaction date maps to 0.
+            If GetString(grd__reg_FormCHG4.Rows(i).Cells(3).Value).Trim.Length > 0 Then
+                B_MBP.Data_From_MBP.Date_Mur = CLng(WebControlCS.UtilHelper.DateToNumber(CDate(grd__reg_FormCHG4.Rows(i).Cells(3).Value)))
+            Else
+                B_MBP.Data_From_MBP.Date_Mur = 0
+            End If
             B_MBP.Data_From_MBP.Person_Name = CStr(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(4).Value, "String"))
             B_MBP.Data_From_MBP.Person_Add = CStr(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(5).Tag, "String"))
             B_MBP.Data_From_MBP.Amount = CDbl(getValue_checkNULL(grd__reg_FormCHG4.Rows(i).Cells(6).Value, "Numeric"))
