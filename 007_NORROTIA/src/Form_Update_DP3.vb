@@ -92,7 +92,7 @@ Partial Public Class Form_Update_DP3
             objFs.Show()
         Else
             Dim result As DialogResult
-            result = MessageBox.Show("Please Select From Listing To Update...", GlobalModule.AppTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            result = MessageBox.Show("Please Select From Listing To Update...", GlobalModule.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
     End Sub
