@@ -32,8 +32,8 @@ Public Class FrmCHGExcel
     ''' </summary>
     Dim DocumentNewName As String
     ''' <summary>
-    ''' Last sheet row to read when saving: Load sets it to 5, and ValidarSecure sets it to 9 plus
-    ''' the number of filled charge-id cells it counts.
+    ''' One past the last sheet row to read when saving: Load sets it to 5, and ValidarSecure sets
+    ''' it to 9 plus the number of filled charge-id cells it counts.
     ''' </summary>
     Dim rowCount As Integer
     Dim data_HMT As DataSet
@@ -323,8 +323,12 @@ Public Class FrmCHGExcel
                     End Try
                     rownull += 1
                 Next
-                ' Only the rows just written are changed; rows below the last one keep whatever
-                ' the sheet held before.
+                ' Rows below the last one written are cleared up to the end of the used range, so
+                ' the rows of an earlier, longer load do not stay on the sheet.
+                Dim last_used_row As Integer = wsheet.UsedRange.Row + wsheet.UsedRange.Rows.Count - 1
+                If last_used_row >= rownull Then
+                    wsheet.Range(rownull & ":" & last_used_row).ClearContents()
+                End If
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(Document)
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(wsheet)
             End If
@@ -450,8 +454,8 @@ Public Class FrmCHGExcel
             Exit Sub
         End Try
 
-        ' ValidarSecure also sets rowCount, which UpdateCatRoles uses as its last row, so it must
-        ' run first.
+        ' ValidarSecure also sets rowCount, which UpdateCatRoles uses to find its last row, so it
+        ' must run first.
         If ValidarSecure() Then
             frmwait = New frm_wait
 
@@ -486,6 +490,11 @@ Public Class FrmCHGExcel
                 Application.DoEvents()
                 Dim r As DialogResult = MessageBox.Show(ochgException.DatabaseError, SMS_TITULO, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+        Else
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(Document)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(wsheet)
+            Me.Document = Nothing
+            Me.wsheet = Nothing
         End If
         objCHG_7 = Nothing
         frmwait.Dispose()
@@ -493,16 +502,16 @@ Public Class FrmCHGExcel
     End Sub
 
     ''' <summary>
-    ''' Reads rows FOOTER_ROW through rowCount and adds one record per row through AddFrom_CHG7. The
+    ''' Reads rows FOOTER_ROW through rowCount - 1 and adds one record per row through AddFrom_CHG7. The
     ''' same Data_CHG_7 object is reused for every row, so each field must be set again for each
     ''' row.
     ''' </summary>
     Private Sub UpdateCatRoles()
         Try
             Dim i As Integer
-            ' The loop runs up to and including rowCount. With three filled charge-id cells,
-            ' ValidarSecure leaves rowCount at 12.
-            For i = FOOTER_ROW To rowCount
+            ' The loop runs up to rowCount - 1, the last filled row. With three filled charge-id
+            ' cells, ValidarSecure leaves rowCount at 12.
+            For i = FOOTER_ROW To rowCount - 1
 
                 ' Any error in a row that is not caught by an inner Try skips the AddFrom_CHG7
                 ' call for that row, so that row is not sent to Insert.
@@ -587,8 +596,8 @@ Public Class FrmCHGExcel
                         objCHG_7.Data_CHG_7.Date_reg_Satisfication = HIGH_DATE
                     End Try
 
-                    ' Unlike the blocks above, the Catch here sets nothing, so a value that fails
-                    ' to parse leaves Delay_Date holding the previous row's value.
+                    ' Like the blocks above, a value that fails to parse sets Delay_Date to
+                    ' HIGH_DATE.
                     Try
 
                         If What_cell(wsheet.Range(COLUMN_FECHA_DESCARGO & i).Value, COLUMN_FECHA_FACTICO).Trim.Length > 0 Then
@@ -597,7 +606,7 @@ Public Class FrmCHGExcel
                             objCHG_7.Data_CHG_7.Delay_Date = HIGH_DATE
                         End If
                     Catch ex As Exception
-
+                        objCHG_7.Data_CHG_7.Delay_Date = HIGH_DATE
                     End Try
                     'setear
                     objCHG_7.Data_CHG_7.Delay_Fact = CStr(What_cell(wsheet.Range(COLUMN_FECHA_FACTICO & i).Value, COLUMN_FECHA_FACTICO))
@@ -632,8 +641,8 @@ Public Class FrmCHGExcel
     ''' </summary>
     Private Function Validar() As Boolean
         Dim _result As Boolean = True
-        dt_emision = Convert.ToInt32(DateToNumber(Me.dtp_Dated.Value))
-        dt_from = Convert.ToInt32(DateToNumber(Me.dtp_from.Value))
+        dt_emision = Convert.ToInt32(DateToNumber(Me.dtp_from.Value))
+        dt_from = Convert.ToInt32(DateToNumber(Me.dtp_Dated.Value))
 
         If Not Me.dtp_Dated.Checked Then
             Dim r As DialogResult = MessageBox.Show("Seleccione Fecha de incio.", "Mensajes..:", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -751,7 +760,7 @@ Public Class FrmCHGExcel
     End Sub
     ''' <summary>
     ''' When saved ids are selected, the sheet rows are removed and the data reloaded only if
-    ''' DeleteRecEx succeeds; if it fails, the sheet is untouched and no message is shown here. With
+    ''' DeleteRecEx succeeds; if it fails, the sheet is untouched and the database error is shown. With
     ''' only unsaved rows selected, the database is not touched.
     ''' </summary>
     Private Sub DeleteRowAndCol(ByVal chid_in_ext As ArrayList)
@@ -768,6 +777,11 @@ Public Class FrmCHGExcel
                 frmwait.Close()
                 Application.DoEvents()
                 Dim r As DialogResult = MessageBox.Show(SMS_CHG7_REM_RECORD2, SMS_TITULO, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                frmwait.Close()
+                Application.DoEvents()
+                frmwait.Dispose()
+                Dim r As DialogResult = MessageBox.Show(ochgException.DatabaseError, SMS_TITULO, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             Delete_Row_from_Sheet()
@@ -808,7 +822,7 @@ Public Class FrmCHGExcel
     ''' <summary>
     ''' The default file name is TF_ followed by the user name. The framer saves the open workbook
     ''' to a new file named by a GUID in the startup folder, which is then copied over the chosen
-    ''' path; the GUID file stays in the startup folder.
+    ''' path; the GUID file is then deleted from the startup folder.
     ''' </summary>
     Private Sub btn_export_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_export.Click
         Dim ext_save As New SaveFileDialog
@@ -823,6 +837,11 @@ Public Class FrmCHGExcel
                 fileTemp = System.Guid.NewGuid.ToString()
                 docTarget.Save(System.Windows.Forms.Application.StartupPath & "\" & fileTemp & ".xls", True)
                 System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & "\" & fileTemp & ".xls", ext_save.FileName, True)
+                ' The framer may keep the saved file open; then it stays, and the export still succeeds.
+                Try
+                    System.IO.File.Delete(System.Windows.Forms.Application.StartupPath & "\" & fileTemp & ".xls")
+                Catch ex As Exception
+                End Try
 
             Catch ex As Exception
                 Dim r As DialogResult = MessageBox.Show(ex.Message)
@@ -846,7 +865,7 @@ Public Class FrmCHGExcel
                 ' This first check reports rowIndex - 1. The later ones report rowCount - 9, which
                 ' is the position of the row among the filled rows, so the third filled row shows
                 ' 3.
-                If What_cell(wsheet.Range(COLUMN_CHARGE_ID & rowIndex).Value, COLUMN_FECHA_FACTICO).Trim.Length = 100 Then
+                If What_cell(wsheet.Range(COLUMN_CHARGE_ID & rowIndex).Value, COLUMN_FECHA_FACTICO).Trim.Length >= 100 Then
                     MessageBox.Show(SMS_CHG7_ROW_EXPE_INVALIDATE & rowIndex - 1, SMS_TITULO, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Dim nil3 = wsheet.Range(COLUMN_CHARGE_ID & rowIndex).Select
                     Return _result
