@@ -134,8 +134,8 @@ Public Class FrmMBP_3Excel
             dt_to = Convert.ToInt32(DateToNumber(Me.dtp_from.Value))
             dt_from = Convert.ToInt32(DateToNumber(Me.dtp_Dated.Value))
         Else
-            dt_to = 0
-            dt_from = 99999999
+            dt_to = 99999999
+            dt_from = 0
         End If
 
 
@@ -370,6 +370,13 @@ Public Class FrmMBP_3Excel
                     i = i + 1
                 Next
 
+                ' Rows below the last one written are cleared up to the end of the used range, so
+                ' the rows of an earlier, longer load do not stay on the sheet.
+                Dim last_used_row As Integer = objSH.UsedRange.Row + objSH.UsedRange.Rows.Count - 1
+                If last_used_row >= i Then
+                    objSH.Range(i & ":" & last_used_row).ClearContents()
+                End If
+
                 ' Released only when data was written. On every path the fields are cleared, so
                 ' the next operation takes the sheet afresh.
                 Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
@@ -382,7 +389,7 @@ Public Class FrmMBP_3Excel
     End Sub
 
     ''' <summary>
-    ''' Reads each sheet row from 15 to myRowCounter into objMBP_3.Data_MBP_3 and queues it with
+    ''' Reads each sheet row from 15 to myRowCounter - 1 into objMBP_3.Data_MBP_3 and queues it with
     ''' AddFrom_MBP_3; nothing reaches the database until btn_status_Click calls Insert. It needs
     ''' objSH and myRowCounter set by validateBdetail and a fresh objMBP_3, and the column mapping
     ''' must stay aligned with call_fill_excel.
@@ -395,7 +402,7 @@ Public Class FrmMBP_3Excel
             Dim count As Integer
 
 
-            For count = 15 To myRowCounter
+            For count = 15 To myRowCounter - 1
                 Try
                     ' eZ carries the Id written by call_fill_excel, tying this row to its loaded
                     ' record.
@@ -468,9 +475,9 @@ Public Class FrmMBP_3Excel
     ''' </summary>
     Private Function call_validate_beforpage() As Boolean
         call_validate_beforpage = True
-        dt_to = Convert.ToInt32(DateToNumber(Me.dtp_Dated.Value))
+        dt_to = Convert.ToInt32(DateToNumber(Me.dtp_from.Value))
 
-        dt_from = Convert.ToInt32(DateToNumber(Me.dtp_from.Value))
+        dt_from = Convert.ToInt32(DateToNumber(Me.dtp_Dated.Value))
         If Not Me.dtp_Dated.Checked Then
             Dim dr_er = MessageBox.Show("ان تاريخ المشغل غير محدد" _
           , C_App_Name, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -508,7 +515,7 @@ Public Class FrmMBP_3Excel
     ''' Scans sheet rows from 15 down while column dz holds text, checking each row's date, email
     ''' and numeric cells; the first empty dz cell ends the scan with success. At the first bad cell
     ''' it warns, selects that cell and returns False. myRowCounter starts at 15 and gains one per
-    ''' scanned row, so with rows 15 to 17 filled it ends at 18, the bound Insert_to_DB uses.
+    ''' scanned row, so with rows 15 to 17 filled it ends at 18, one past the last row Insert_to_DB reads.
     ''' </summary>
     Private Function validateBdetail() As Boolean
         validateBdetail = False
@@ -750,6 +757,11 @@ Public Class FrmMBP_3Excel
              , C_App_Name, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
+        Else
+            Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+            Runtime.InteropServices.Marshal.ReleaseComObject(objSH)
+            objExcel = Nothing
+            objSH = Nothing
         End If
 
         objMBP_3 = Nothing
@@ -916,6 +928,12 @@ Public Class FrmMBP_3Excel
 
                 Dim dr_er As DialogResult = MessageBox.Show("اتمت العملية بنجاح" _
                     , C_App_Name, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                myWait.Close()
+                Application.DoEvents()
+
+                Dim dr_er As DialogResult = MessageBox.Show(objException.DatabaseError _
+                    , C_App_Name, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
 
@@ -942,7 +960,7 @@ Public Class FrmMBP_3Excel
             Exit Sub
         End Try
 
-        For Ddi As Integer = arr_rownum.Count To 2 Step -1
+        For Ddi As Integer = arr_rownum.Count To 1 Step -1
             objExcel.ActiveSheet.Rows(arr_rownum.Item(Ddi - 1)).Delete()
         Next
         Try
@@ -962,8 +980,8 @@ Public Class FrmMBP_3Excel
 
     ''' <summary>
     ''' Export: saves the framer's document to a GUID-named file under the startup path, then copies
-    ''' that file over the chosen destination. The fresh GUID keeps repeated exports from colliding
-    ''' in that folder. Any failure is shown as a plain message.
+    ''' that file over the chosen destination and deletes it. The fresh GUID keeps repeated exports
+    ''' from colliding in that folder. Any failure is shown as a plain message.
     ''' </summary>
     Private Sub btn_export_Click(ByVal sender As System.Object, _
                               ByVal e As System.EventArgs) Handles btn_export.Click
@@ -983,12 +1001,23 @@ Public Class FrmMBP_3Excel
                 Dim Mystr As String = Guid.NewGuid.ToString
                 V_webFramcont.Save(System.Windows.Forms.Application.StartupPath & c_save_templates_pat & Mystr & c_xlxs_ext, True, Type.Missing, Type.Missing)
                 File.Copy(System.Windows.Forms.Application.StartupPath & c_save_templates_pat & Mystr & c_xlxs_ext, SaveFileDialog1.FileName, True)
+                ' The framer may keep the saved file open; then it stays, and the export still succeeds.
+                Try
+                    File.Delete(System.Windows.Forms.Application.StartupPath & c_save_templates_pat & Mystr & c_xlxs_ext)
+                Catch ex As Exception
+                End Try
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
 
         End If
+
+        Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+        Runtime.InteropServices.Marshal.ReleaseComObject(objSH)
+        objExcel = Nothing
+        objSH = Nothing
+        SaveFileDialog1.Dispose()
 
     End Sub
     ''' <summary>
