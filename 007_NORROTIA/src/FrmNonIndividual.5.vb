@@ -79,14 +79,14 @@ Partial Public Class FrmNonIndividual
             MessageBox.Show(Constants.ENTER_EXT_MSG, Constants.APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtExt.Focus()
 
-        ElseIf Len(Trim(txtFromTime.Text)) = 0 Then
+        ElseIf Len(Trim(txtFromTime.Text)) = 0 AndAlso cmbOwnershipValueAbs.Text <> Constants.ABS_ARABIC Then
             Dim dia As DialogResult = MessageBox.Show(Constants.ENTER_FROM_TIME_MSG, Constants.APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtFromTime.Focus()
 
         Else
-            ' This branch is reached only after the previous ElseIf has required txtFromTime
-            ' to be non-empty. So whenever cmbOwnershipValueAbs.Text equals ABS_ARABIC, this
-            ' shows CLEAR_VALUE_MSG and exits. The explicit Return is needed because the check
+            ' The previous ElseIf requires txtFromTime only when cmbOwnershipValueAbs.Text is
+            ' not ABS_ARABIC. With ABS_ARABIC, a non-empty txtFromTime makes this
+            ' show CLEAR_VALUE_MSG and exit. The explicit Return is needed because the check
             ' sits inside the Else block; without it, control would fall through into the
             ' owner and address checks.
             If cmbOwnershipValueAbs.Text = Constants.ABS_ARABIC Then
@@ -200,14 +200,14 @@ Partial Public Class FrmNonIndividual
                     DefaultData.SelectedTab = tabOwnership
                     Dim dia As DialogResult = MessageBox.Show(Constants.ENTER_SHARE_VALUE_MSG, Constants.APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtNationality.Focus()
-                ElseIf Len(Trim(txtOwningRatio.Text)) = 0 Then
+                ElseIf Len(Trim(txtOwningRatio.Text)) = 0 AndAlso cmbOwnershipAbs.Text <> Constants.ABS_ARABIC Then
                     DefaultData.SelectedTab = tabOwnership
                     Dim dia As DialogResult = MessageBox.Show(Constants.ENTER_FROM_TIME_MSG, Constants.APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtOwningRatio.Focus()
                 Else
-                    ' Reached only after txtOwningRatio was required to be non-empty just
-                    ' above. So when cmbOwnershipAbs.Text equals ABS_ARABIC, this always
-                    ' reports CLEAR_VALUE_MSG and returns False.
+                    ' txtOwningRatio is required just above only when cmbOwnershipAbs.Text is
+                    ' not ABS_ARABIC. With ABS_ARABIC, a non-empty txtOwningRatio makes this
+                    ' report CLEAR_VALUE_MSG and return False.
                     If cmbOwnershipAbs.Text = Constants.ABS_ARABIC Then
                         If Len(Trim(txtOwningRatio.Text)) <> 0 Then
                             DefaultData.SelectedTab = tabOwnership
