@@ -104,18 +104,27 @@ Public Class FrmSHExealReport
 
     ''' <summary>
     ''' Shows the wait form and calls DoEvents so it paints before the slow database read and sheet
-    ''' fill, which run in that order because LoadDocBase renders dataSH1.
+    ''' fill, which run in that order because LoadDocBase renders dataSH1. An error in either closes
+    ''' the wait form and is shown.
     ''' </summary>
     Private Sub LoadAllData()
         frw = New frm_wait
         frw.Show()
         Application.DoEvents()
-        LoadMasterData()
-        Call LoadDocBase()
+        Dim loadError As String = Nothing
+        Try
+            LoadMasterData()
+            Call LoadDocBase()
+        Catch ex As Exception
+            loadError = ex.Message
+        End Try
         frw.Close()
         Application.DoEvents()
         frw.Dispose()
         Application.DoEvents()
+        If loadError IsNot Nothing Then
+            MessageBox.Show(loadError, W23ACBLL.W2Bxe.XBRLCom.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     ''' <summary>
@@ -244,7 +253,8 @@ Public Class FrmSHExealReport
                 ' Any exception skips only the current row, so that row is not added and the rows
                 ' after it still are.
                 Try
-                    Me.FormSH2.Data_From_SH2.Id = CLng(fncs.ConvertNum(Me.oSheet.Range("R" & Row_No_1).Value, "en"))
+                    Dim idText As String = fncs.ConvertNum(Me.oSheet.Range("R" & Row_No_1).Value, "en")
+                    Me.FormSH2.Data_From_SH2.Id = If(idText.Trim.Length > 0, CLng(idText), 0)
                     Me.FormSH2.Data_From_SH2.Folio_No = fncs.ConvertNum(Me.oSheet.Range("C" & Row_No_1).Value, "en")
                     Me.FormSH2.Data_From_SH2.P_Name = fncs.ConvertNum(Me.oSheet.Range("D" & Row_No_1).Value, "en")
 
@@ -268,7 +278,7 @@ Public Class FrmSHExealReport
                     End If
 
                     Me.FormSH2.Data_From_SH2.Original_Share = fncs.ConvertNum(Me.oSheet.Range("H" & Row_No_1).Value, "en")
-                    Me.FormSH2.Data_From_SH2.Total_Num_Share = CDbl(fncs.ConvertNum(Me.oSheet.Range("I" & Row_No_1).Value, "en"))
+                    Me.FormSH2.Data_From_SH2.Total_Num_Share = If(CStr(fncs.ConvertNum(Me.oSheet.Range("I" & Row_No_1).Value, "en")).Trim.Length > 0, CDbl(fncs.ConvertNum(Me.oSheet.Range("I" & Row_No_1).Value, "en")), 0)
                     Me.FormSH2.Data_From_SH2.Distinctive_From = fncs.ConvertNum(Me.oSheet.Range("J" & Row_No_1).Value, "en")
                     Me.FormSH2.Data_From_SH2.Distinctive_To = fncs.ConvertNum(Me.oSheet.Range("K" & Row_No_1).Value, "en")
 
@@ -278,8 +288,8 @@ Public Class FrmSHExealReport
                         Me.FormSH2.Data_From_SH2.Date_Duplicate = Nothing
                     End If
                     Me.FormSH2.Data_From_SH2.Resion_Duplicate = fncs.ConvertNum(Me.oSheet.Range("M" & Row_No_1).Value, "en")
-                    Me.FormSH2.Data_From_SH2.No_Sh_Applicable = CDbl(fncs.ConvertNum(Me.oSheet.Range("N" & Row_No_1).Value, "en"))
-                    Me.FormSH2.Data_From_SH2.Total_No_Sh_Dup = CDbl(fncs.ConvertNum(Me.oSheet.Range("O" & Row_No_1).Value, "en"))
+                    Me.FormSH2.Data_From_SH2.No_Sh_Applicable = If(CStr(fncs.ConvertNum(Me.oSheet.Range("N" & Row_No_1).Value, "en")).Trim.Length > 0, CDbl(fncs.ConvertNum(Me.oSheet.Range("N" & Row_No_1).Value, "en")), 0)
+                    Me.FormSH2.Data_From_SH2.Total_No_Sh_Dup = If(CStr(fncs.ConvertNum(Me.oSheet.Range("O" & Row_No_1).Value, "en")).Trim.Length > 0, CDbl(fncs.ConvertNum(Me.oSheet.Range("O" & Row_No_1).Value, "en")), 0)
                     Me.FormSH2.Data_From_SH2.Ref_Member = fncs.ConvertNum(Me.oSheet.Range("P" & Row_No_1).Value, "en")
                     Me.FormSH2.Data_From_SH2.Remarks = fncs.ConvertNum(Me.oSheet.Range("Q" & Row_No_1).Value, "en")
 
@@ -341,6 +351,11 @@ Public Class FrmSHExealReport
                 Dim DR As DialogResult
                 DR = MessageBox.Show(We2.DatabaseError, W23ACBLL.W2Bxe.XBRLCom.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+        Else
+            Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
+            Runtime.InteropServices.Marshal.ReleaseComObject(WbDoc)
+            WbDoc = Nothing
+            oSheet = Nothing
         End If
         FormSH2 = Nothing
         frw.Dispose()
@@ -368,8 +383,12 @@ Public Class FrmSHExealReport
         If Not (dataSH1 Is Nothing) Then
             If Not (dataSH1.Tables(TB_NAME_SH2) Is Nothing) Then
 
+                Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
+                Runtime.InteropServices.Marshal.ReleaseComObject(WbDoc)
                 WbDoc = DSO.ActiveDocument
                 oSheet = WbDoc.ActiveSheet
+                oSheet.Range("A12:A" & oSheet.Rows.Count).ClearContents()
+                oSheet.Range("C12:R" & oSheet.Rows.Count).ClearContents()
                 ' Select with an empty filter returns every row of the table, ordered by the
                 ' PK_CON_SH2 sort expression.
                 For Each dtrow As DataRow In dataSH1.Tables(TB_NAME_SH2).Select("", PK_CON_SH2)
@@ -464,16 +483,19 @@ Public Class FrmSHExealReport
         oSelect_Celx = WbDoc.Application.Selection
         one1 = oSelect_Celx.Row()
         nowr2 = (oSelect_Celx.Rows()).count
-        ' Only a selection starting in row 1 is refused here; any other start row goes on to the
-        ' confirmation prompt.
-        If one1 > 1 Then
+        ' A selection starting above row 12, the first data row, is refused here; any other start
+        ' row goes on to the confirmation prompt.
+        If one1 > 11 Then
 
             Dim dval As DialogResult
             dval = MessageBox.Show("คุณต้องการลบบรรทัดที่เลือกใช่หรือไม่", W23ACBLL.W2Bxe.XBRLCom.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             If dval = Windows.Forms.DialogResult.Yes Then
                 For v1 As Integer = one1 To (((nowr2 + one1) - 1))
-                    Dim re3 As Integer
-                    re3 = CInt(fncs.ConvertNum(oSheet.Range("R" & v1).Value, "en"))
+                    Dim re3 As Integer = 0
+                    Dim idText As String = fncs.ConvertNum(oSheet.Range("R" & v1).Value, "en")
+                    If idText.Trim.Length > 0 Then
+                        re3 = CInt(idText)
+                    End If
 
                     ' Only positive ids are sent for database deletion, but every selected row
                     ' number goes into al_Cell so that unsaved rows are also removed from the
@@ -602,8 +624,8 @@ Public Class FrmSHExealReport
         Dim iResult As Boolean = True
         ' These fields are overwritten here, but btn_OK_Click goes on to LoadMasterData, which
         ' recomputes them from the checked pickers.
-        int_dt_to = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dtp_from.Value))
-        int_dt_from = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dtp_Dated.Value))
+        int_dt_to = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dtp_Dated.Value))
+        int_dt_from = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dtp_from.Value))
         If Not dtp_Dated.Checked Then
             Dim dr As DialogResult
             dr = MessageBox.Show("กรุณาเลือกถึงวันที่", "ตรวจสอบถึงวันที่", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -660,6 +682,10 @@ Public Class FrmSHExealReport
         svs.Title = "บันทึกแปลงทะเบียนผู้ถือหุ้น"
         svs.Filter = "Workbook (*.xls)|*.xls|All Files (*.*)|*.*"
         svs.FileName = "แปลงทะเบียนผู้ถือหุ้น_" & W23ACBLL.W2Bxe.XBRLCom.CompanyName & ".xls"
+        Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
+        Runtime.InteropServices.Marshal.ReleaseComObject(WbDoc)
+        WbDoc = Nothing
+        oSheet = Nothing
         If svs.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 DSO.CreateControl()
@@ -670,6 +696,10 @@ Public Class FrmSHExealReport
                 DSO.Save(System.Windows.Forms.Application.StartupPath & "\XBRLTxEx\" & FirstDellist & ".xls", True, Type.Missing, Type.Missing)
 
                 System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & "\XBRLTxEx\" & FirstDellist & ".xls", svs.FileName, True)
+                Try
+                    System.IO.File.Delete(System.Windows.Forms.Application.StartupPath & "\XBRLTxEx\" & FirstDellist & ".xls")
+                Catch ex As Exception
+                End Try
             Catch ex As Exception
                 Dim dr As Windows.Forms.DialogResult
                 dr = MessageBox.Show(ex.Message)
