@@ -174,6 +174,7 @@ Partial Public Class Frm_AuditorMaster
                 MessageBox.Show(MSG_U00040, GLB_MESSAGE_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, GLB_MESSAGE_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
