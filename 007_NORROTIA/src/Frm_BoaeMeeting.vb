@@ -169,12 +169,17 @@ Public Class Frm_BoaeMeeting
         ' Order matters: loadData fills Ds_Commit, Ds_Desig and Ds_Board; loadCmb needs Ds_Commit;
         ' ClearData ticks the Meeting option, which fires RadioButton1_CheckChanged to fill the
         ' grid; setRadioSet shows a saved record; Add1 then ticks its saved attendance.
-        LoadFinancialYear()
-        loadData()
-        loadCmb()
-        ClearData()
-        setRadioSet(mIntBoardid)
-        Add1(mIntBoardid)
+        Try
+            LoadFinancialYear()
+            loadData()
+            loadCmb()
+            ClearData()
+            setRadioSet(mIntBoardid)
+            Add1(mIntBoardid)
+        Catch ex As Exception
+            FR_wait.Hide()
+            MessageBox.Show(ex.Message, GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
         FR_wait.Close()
         ' DoEvents lets the closed wait form disappear from the screen before it is disposed.
@@ -320,7 +325,7 @@ Public Class Frm_BoaeMeeting
         If rb_subYes.Checked = True Then
             Label3.Text = "Start Meeting On Time"
             txt_no.Text = ""
-            cmb_ComName.Enabled = True
+            cmb_ComName.Enabled = False
             ' If index 0 differs from the current selection, this fires
             ' cmb_ComName_SelectedIndexChanged, whose rows LoadDirect then replaces with the full
             ' director list.
@@ -505,6 +510,7 @@ Public Class Frm_BoaeMeeting
                 FR_wait.Close()
                 System.Windows.Forms.Application.DoEvents()
 
+                Ds_Board = obj_Meet.GetRecord1(GlobVar.giUserid, mintMode, Exc)
                 Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Data updated successfully for the selected records.", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
@@ -564,6 +570,7 @@ Public Class Frm_BoaeMeeting
                             ' The committee is found by name. With two committees of the same name
                             ' the first is chosen, and a name not in the list gives -1 and no
                             ' selection.
+                            cmb_ComName.SelectedIndex = -1
                             cmb_ComName.SelectedIndex = cmb_ComName.Items.IndexOf(x)
                         End If
                     End If
