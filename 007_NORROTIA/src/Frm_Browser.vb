@@ -45,6 +45,7 @@ Public Class Frm_Browser
         w = New frm_wait
         w.Show()
         Try
+        Try
 
             htmlfile = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
 
@@ -65,7 +66,9 @@ Public Class Frm_Browser
             docsa.visible = False
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Me.Close()
+            Exit Sub
         End Try
 
         Try
@@ -82,11 +85,13 @@ Public Class Frm_Browser
             End With
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Me.Close()
+            Exit Sub
         End Try
 
-        ' This runs outside any Try, so if creating the browser or navigating failed above, the
-        ' error comes out here.
+        ' If creating the browser or navigating failed above, fill has already returned before
+        ' this line.
         doc = docsa.Document
 
         ' This takes the first element named "cin" on the page. If there is none, the value
@@ -114,10 +119,16 @@ Public Class Frm_Browser
             Me.Close()
 
         End If
-        w.Close()
-        ' The process started at the top is ended only after the scrape and the grid fill have
-        ' both run.
-        pro.Kill()
+        Finally
+            w.Close()
+            ' The process started at the top is ended only after the scrape and the grid fill have
+            ' both run.
+            Try
+                pro.Kill()
+            Catch ex As InvalidOperationException
+            End Try
+            If docsa IsNot Nothing Then docsa.Quit()
+        End Try
 
     End Sub
 
@@ -163,7 +174,7 @@ Public Class Frm_Browser
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
