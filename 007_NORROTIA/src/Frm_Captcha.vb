@@ -82,6 +82,7 @@ Public Class frm_Captcha
                     Dim b As Bitmap = CType(Clipboard.GetDataObject().GetData(DataFormats.Bitmap), Bitmap)
                     b.Save((Application.StartupPath) + "\DcaportalCaptchaImage.jpg")
                     SetSessionMstStr("Captcha Downloaded", "DCA_STATUS")
+                    b.Dispose()
                     b = Nothing
                     doc2 = Nothing
                     Exit For
