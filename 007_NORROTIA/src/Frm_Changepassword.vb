@@ -34,7 +34,9 @@ Public Class Frm_Changepassword
                 Next
             End If
         Catch ex As Exception
-
+            Me.strPass = Nothing
+            Me.strAdminPassword = Nothing
+            MessageBox.Show(ex.Message, Program.glbmsg, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -137,6 +139,11 @@ Public Class Frm_Changepassword
 
         tokenException = BrasatiaException.BrasatiaException.getNewObject
 
+        If Me.strPass Is Nothing OrElse Me.strAdminPassword Is Nothing Then
+            msg = MessageBox.Show("User details could not be loaded. Password cannot be changed.", Program.glbmsg, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         If UpDatePasswordValidate() = True Then
             Exit Sub
         End If
@@ -145,13 +152,13 @@ Public Class Frm_Changepassword
         objEnity.UserID = EncriptDecript.Encrypt(txt_UserName.Text)
 
         If Chk_login.Checked = True Then
-            objEnity.Pwd = EncriptDecript.Encrypt(txt_newLogin_pass.Text)
+            objEnity.Pwd = EncriptDecript.Encrypt(txt_newLogin_pass.Text.Trim)
         Else
             objEnity.Pwd = EncriptDecript.Encrypt(Me.strPass)
         End If
 
         If chk_admin.Checked = True Then
-            objEnity.Admin_Pwd = EncriptDecript.Encrypt(txt_confAdmin_pass.Text)
+            objEnity.Admin_Pwd = EncriptDecript.Encrypt(txt_confAdmin_pass.Text.Trim)
         Else
             objEnity.Admin_Pwd = EncriptDecript.Encrypt(Me.strAdminPassword)
         End If
