@@ -96,7 +96,7 @@ Public Class Frm_CommiteeMaster
                 ' left out. A member with two designation rows appears twice.
                 Dim qCommiteeMem As Object = From c In oComiteeMem.Tables(COMM_TABLE) _
                  Join d In oDirector.Tables("D_I_DESIGNATION") On AssignToStr(c.Item("id"), "0") Equals AssignToStr(d.Item("directerId"), "0") _
-                 Select FNAME = AssignToStr(c.Item("FNAME"), "").ToString, MNAME = AssignToStr(c.Item("MNAME"), "").ToString, LNAME = AssignToStr(c.Item("LNAME"), "").ToString, Name = AssignToStr(c.Item("Name"), "").ToString, TXT = AssignToStr(d.Item("TXT"), "").ToString, directerId = AssignToStr(c.Item("directerId"), "").ToString
+                 Select FNAME = AssignToStr(c.Item("FNAME"), "").ToString, MNAME = AssignToStr(c.Item("MNAME"), "").ToString, LNAME = AssignToStr(c.Item("LNAME"), "").ToString, Name = AssignToStr(c.Item("Name"), "").ToString, TXT = AssignToStr(d.Item("TXT"), "").ToString, directerId = AssignToStr(c.Item("id"), "").ToString
 
                 For Each oCommiteeMem As Object In qCommiteeMem
                     Dim meminfo As ListViewItem = lst_director.Items.Add(GetFullName(oCommiteeMem.FNAME, oCommiteeMem.MNAME, oCommiteeMem.LNAME))
