@@ -33,7 +33,7 @@ Partial Public Class Frm_CompanyMas
     ''' </summary>
     Private bEditFlag As Boolean
     ''' <summary>
-    ''' Wait screen shown while saving; Save_Data closes it once the insert succeeds.
+    ''' Wait screen shown while saving; Button_Save_Click closes it when the save ends.
     ''' </summary>
     Private fn As frm_wait
     ''' <summary>
@@ -85,11 +85,15 @@ Partial Public Class Frm_CompanyMas
         ' Lets the wait form paint before the save, which runs on the UI thread and blocks it
         ' until it finishes.
         Application.DoEvents()
-        If bEditFlag = False Then
-            Save_Data()
-        Else
-            Edit_Data()
-        End If
+        Try
+            If bEditFlag = False Then
+                Save_Data()
+            Else
+                Edit_Data()
+            End If
+        Finally
+            fn.Close()
+        End Try
     End Sub
 
     ''' <summary>
