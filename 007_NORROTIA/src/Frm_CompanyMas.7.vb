@@ -234,14 +234,17 @@ Partial Class Frm_CompanyMas
         orn = New frm_wait
         orn.Show()
         System.Windows.Forms.Application.DoEvents()
-        osd()
-        If orf = True Then
-            osj()
-        End If
-        orn.Close()
-        System.Windows.Forms.Application.DoEvents()
-        orn.Dispose()
-        System.Windows.Forms.Application.DoEvents()
+        Try
+            osd()
+            If orf = True Then
+                osj()
+            End If
+        Finally
+            orn.Close()
+            System.Windows.Forms.Application.DoEvents()
+            orn.Dispose()
+            System.Windows.Forms.Application.DoEvents()
+        End Try
     End Sub
     Private Sub chk_Auth_nameoftheorg_CheckedChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles chk_Auth_nameoftheorg.CheckedChanged
         If chk_Auth_nameoftheorg.Checked = True Then
@@ -301,7 +304,9 @@ Partial Class Frm_CompanyMas
     End Sub
 
     Private Sub txt_Companyemail_KeyDown(ByVal e As Object, ByVal i As System.Windows.Forms.KeyEventArgs) Handles txt_Companyemail.KeyDown
+        Dim e_sel As Integer = txt_Companyemail.SelectionStart
         txt_Companyemail.Text = txt_Companyemail.Text.ToUpper()
+        txt_Companyemail.SelectionStart = e_sel
     End Sub
     Private Sub txt_Companyemail_KeyPress(ByVal e As Object, ByVal i As System.Windows.Forms.KeyPressEventArgs) Handles txt_Companyemail.KeyPress
         ' The first character typed into an empty box is tested against one pooled character-code
