@@ -64,13 +64,13 @@ Partial Public Class Frm_CompanyMas
             Cmb_AssetLev.ItemData.Add("")
         ElseIf Cmb_DataCriteria.Text = "" Then
 
-            ' With no data criterion, the enterprise level picks the branch. Only "Property"
-            ' and "MarketingAndDistributionEnterprise" are handled here, so any other level,
-            ' including an empty one, leaves the list empty.
+            ' With no data criterion, the enterprise level picks the branch. Only "Property",
+            ' "MarketingAndDistributionEnterprise" and an empty level are handled here, so any
+            ' other level leaves the list empty.
             If Cmb_Enterprslevl.Text = "Property" Then
                 ' The asset type text must match the entry exactly, punctuation included, such
                 ' as the trailing full stop in "FreeHold Land & Bldng.". A type that matches
-                ' neither test in this block leaves the list empty.
+                ' none of the tests in this block leaves the list empty.
                 If Cmb_AssettypCrit.Text = "FreeHold Land & Bldng." Then
                     ' The freehold case offers the four categories without the blank fifth
                     ' entry, so the list holds only indexes 0 to 3.
@@ -98,11 +98,20 @@ Partial Public Class Frm_CompanyMas
                     ' type is not freehold.
                     Cmb_AssetLev.Items.Add("")
                     Cmb_AssetLev.ItemData.Add("")
+                ElseIf Cmb_AssettypCrit.Text = "Long Term Leashold Land" Then
+                    Cmb_AssetLev.Items.Add("Plant & Machinary")
+                    Cmb_AssetLev.ItemData.Add("PlantMachinary22")
+                    Cmb_AssetLev.Items.Add("Office Equipments")
+                    Cmb_AssetLev.ItemData.Add("OfficeEquipments22")
+                    Cmb_AssetLev.Items.Add("Furniture,Fittings,Computers")
+                    Cmb_AssetLev.ItemData.Add("FurnitureFittingsComputer22")
+                    Cmb_AssetLev.Items.Add("Vehicles")
+                    Cmb_AssetLev.ItemData.Add("Vehicles22")
                 End If
             ElseIf Cmb_Enterprslevl.Text = "MarketingAndDistributionEnterprise" Then
-                ' Under the marketing and distribution level, the two handled types give the
-                ' same results as under "Property": four pairs for freehold and five for
-                ' investment property.
+                ' Under the marketing and distribution level, the three handled types give the
+                ' same results as under "Property": four pairs for freehold and long term
+                ' leasehold, five for investment property.
                 If Cmb_AssettypCrit.Text = "FreeHold Land & Bldng." Then
                     Cmb_AssetLev.Items.Add("Plant & Machinary")
                     Cmb_AssetLev.ItemData.Add("PlantMachinary22")
@@ -123,6 +132,20 @@ Partial Public Class Frm_CompanyMas
                     Cmb_AssetLev.ItemData.Add("Vehicles22")
                     Cmb_AssetLev.Items.Add("")
                     Cmb_AssetLev.ItemData.Add("")
+                ElseIf Cmb_AssettypCrit.Text = "Long Term Leashold Land" Then
+                    Cmb_AssetLev.Items.Add("Plant & Machinary")
+                    Cmb_AssetLev.ItemData.Add("PlantMachinary22")
+                    Cmb_AssetLev.Items.Add("Office Equipments")
+                    Cmb_AssetLev.ItemData.Add("OfficeEquipments22")
+                    Cmb_AssetLev.Items.Add("Furniture,Fittings,Computers")
+                    Cmb_AssetLev.ItemData.Add("FurnitureFittingsComputer22")
+                    Cmb_AssetLev.Items.Add("Vehicles")
+                    Cmb_AssetLev.ItemData.Add("Vehicles22")
+                End If
+            ElseIf Cmb_Enterprslevl.Text = "" Then
+                If Cmb_AssettypCrit.Text = "FreeHold Land & Bldng." Then
+                    Cmb_AssetLev.Items.Add("Furniture,Fittings,Computers")
+                    Cmb_AssetLev.ItemData.Add("FurnitureFittingsComputer22")
                 End If
             End If
         ElseIf Cmb_DataCriteria.Text = "" Then
