@@ -70,8 +70,8 @@ Public Class Frm_Cos
     Dim Prev_FromNo As Integer = 0
     Dim Prev_ToNo As Integer = 0
     ''' <summary>
-    ''' Running sums taken from the cell Tags of the row that raised the change while that row is
-    ''' ticked; SetAndSaveTransferDetails copies them into the new entry.
+    ''' Sums taken from the cell Tags of all ticked rows, rebuilt from zero on each cell change;
+    ''' SetAndSaveTransferDetails copies them into the new entry.
     ''' </summary>
     Dim _AmtPayble As Double = 0.0
     Dim _AmtPaid As Double = 0.0
@@ -187,7 +187,7 @@ Public Class Frm_Cos
         ' empty span strings and DisNo 0.
         If IsUpdateProperty Then
             SetAndSaveTransferDetails()
-            If Issaved Then
+            If Issaved AndAlso Prev_FolioNo <> 0 Then
                 ' UpdateTransfer runs only after the insert succeeds, because it needs
                 ' Prev_FolioNo from that insert.
                 UpdateTransfer()
@@ -228,8 +228,8 @@ Public Class Frm_Cos
         ' Called from Load with curAuthcapid, which is matched against the ledger Id column. The
         ' AuthcapialMasterId filter uses getFolioNo(disidname) unquoted, so if that lookup finds
         ' no row the filter ends in "= ", Select throws, and the Catch below ends filling with the
-        ' grid already cleared. Any other exception also stops filling silently, leaving the rows
-        ' added so far.
+        ' grid already cleared. Any other exception also stops filling, leaving the rows added so
+        ' far; a message is shown and Save is disabled.
         Dim j As Integer
         Dim k As Integer
         Dim rows_Folio() As DataRow
@@ -274,8 +274,7 @@ Public Class Frm_Cos
                                 grd_shareSplit.Rows.Item(k).Cells(2).Value = Common.CheckNull(rows_Folio(i)("NoofShareInCertific"), "banb").ToString
                                 ' Column 3 is the one UpdateCellInfo sums into DisNo.
                                 ' Certificate_Details and Alimitedptn_str end up holding the last
-                                ' row's values, and Certificate_Details is reused as column 3 for
-                                ' rows LoadShareGrid_ByApplicant appends.
+                                ' row's values.
                                 grd_shareSplit.Rows.Item(k).Cells(3).Value = Common.CheckNull(rows_Folio(i)("NoofShareInCertific"), "et")
                                 Certificate_Details = CStr(Common.CheckNull(rows_Folio(i)("NoofShareInCertific"), "et"))
                                 grd_shareSplit.Rows.Item(k).Cells(4).Value = Common.CheckNull(rows_Folio(i)("Amtpayble"), "et")
@@ -309,6 +308,8 @@ Public Class Frm_Cos
             End If
 
         Catch ex As Exception
+            btn_Save.Enabled = False
+            Dim Dlresult As DialogResult = MessageBox.Show("Some problem occured during loading.")
         End Try
 
     End Sub
@@ -346,7 +347,7 @@ Public Class Frm_Cos
                                 grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(1).Value = getCurAuthCp(CInt(Common.CheckNull(objRows("CertificNo"), "ezd"))) + " - " + getFolioNo(CInt(Common.CheckNull(objRows("CertificNo"), "ezd"))) + ""
 
                                 grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(2).Value = Common.CheckNull(collection(i)("NoofShareInCertific"), "banb").ToString
-                                grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(3).Value = Certificate_Details
+                                grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(3).Value = Common.CheckNull(collection(i)("NoofShareInCertific"), "et")
                                 grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(4).Value = Common.CheckNull(collection(i)("Amtpayble"), "et")
                                 grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(5).Value = Common.CheckNull(collection(i)("CertificNo"), "et")
                                 grd_shareSplit.Rows.Item(ClickHoldingIndex).Cells(6).Value = Common.CheckNull(collection(i)("AmtPaid"), "et")
@@ -482,31 +483,32 @@ Public Class Frm_Cos
         UpdateCellInfo(e)
     End Sub
     ''' <summary>
-    ''' Rescans every row on each change. Each ticked row adds column 3 to DisNo. The first ticked
-    ''' row found while the span is empty seeds it from Cells(1) and Cells(2). The row that raised
+    ''' Rescans every row on each change. Each ticked row adds column 3 to DisNo and its Tag amounts
+    ''' to the amount sums. The first ticked row found while the span is empty seeds it from the
+    ''' Cells(0) and Cells(1) Tags. The row that raised
     ''' the change either extends the high end, extends the low end, or, unless this pass already
     ''' seeded or extended the span, sets IsUpdateProperty False.
     ''' </summary>
     Private Sub UpdateCellInfo(ByVal e As DataGridViewCellEventArgs)
         Dim IsTransferedRecordProcessed As Boolean = False
         DisNo = 0
+        _AmtPayble = 0.0
+        _AmtPaid = 0.0
+        _AmtDue = 0.0
         For Each row As DataGridViewRow In grd_shareSplit.Rows
 
             If row.Cells(0).Value = True Then
 
 
                 DisNo += row.Cells(3).Value  'for number of share counting .. 
-                If e.RowIndex = row.Index Then
-                    ' Only the changed row adds its amounts, and it adds them on every pass where
-                    ' that row is ticked.
-                    _AmtPayble += row.Cells(4).Tag
-                    _AmtPaid += row.Cells(5).Tag
-                    _AmtDue += row.Cells(6).Tag
+                ' Every ticked row adds its amounts, like DisNo above.
+                _AmtPayble += row.Cells(4).Tag
+                _AmtPaid += row.Cells(5).Tag
+                _AmtDue += row.Cells(6).Tag
 
-                End If
                 If DisNoFrom_str = "" Then
-                    DisNoFrom_str = CStr(row.Cells(1).Value)
-                    DisNoTo_str = CStr(row.Cells(2).Value)
+                    DisNoFrom_str = CStr(row.Cells(0).Tag)
+                    DisNoTo_str = CStr(row.Cells(1).Tag)
                     ' Prev_FromNo takes column 7, the hidden ShareAllotmentId column.
                     Prev_FromNo = CInt(row.Cells(7).Value)
                     IsUpdateProperty = True
@@ -515,27 +517,27 @@ Public Class Frm_Cos
 
                 If e.RowIndex = row.Index Then
 
-                    ' Worked example: DisNoTo_str is "100" and the changed row's Cells(2) is 101,
-                    ' so DisNoTo_str becomes "101". A Cells(2) of 150 falls through to the other
-                    ' branches.
-                    If row.Cells(2).Value = CDbl(DisNoTo_str) + 1 Then
+                    ' Worked example: DisNoTo_str is "100" and the changed row's Tags run from 101
+                    ' to 150, so DisNoTo_str becomes "150". A row starting at 160 falls through to
+                    ' the other branches.
+                    If CDbl(row.Cells(0).Tag) = CDbl(DisNoTo_str) + 1 Then
 
                         DisNoTo_str = ""
-                        DisNoTo_str = CStr(row.Cells(2).Value)
+                        DisNoTo_str = CStr(row.Cells(1).Tag)
                         Prev_ToNo = CInt(row.Cells(3).Value)
                         IsUpdateProperty = True
 
                         IsTransferedRecordProcessed = True
-                    ElseIf row.Cells(1).Value = CDbl(DisNoFrom_str) - 1 Then
+                    ElseIf CDbl(row.Cells(1).Tag) = CDbl(DisNoFrom_str) - 1 Then
                         DisNoFrom_str = ""
 
                         Prev_FromNo = CInt(row.Cells(3).Value)
-                        DisNoFrom_str = CStr(row.Cells(1).Value)
+                        DisNoFrom_str = CStr(row.Cells(0).Tag)
                         IsUpdateProperty = True
                         IsTransferedRecordProcessed = True
                     ElseIf Not IsTransferedRecordProcessed Then
-                        If row.Cells(2).Value <> CDbl(DisNoTo_str) + 1 Or
-                           row.Cells(1).Value <> CDbl(DisNoFrom_str) - 1 Then
+                        If CDbl(row.Cells(0).Tag) <> CDbl(DisNoTo_str) + 1 Or
+                           CDbl(row.Cells(1).Tag) <> CDbl(DisNoFrom_str) - 1 Then
                             IsUpdateProperty = False
                         End If
                     End If
@@ -546,8 +548,8 @@ Public Class Frm_Cos
 
 
     ''' <summary>
-    ''' Queues one record per qualifying row, rebuilt from its cells and Tags. Id comes from
-    ''' Cells(7), ShareAllotmentId from the row Tag, FlagN2 is Prev_FolioNo and FlagC2 is "1".
+    ''' Queues one record per qualifying row, rebuilt from its cells and Tags. Id comes from the
+    ''' row Tag, ShareAllotmentId from Cells(7), FlagN2 is Prev_FolioNo and FlagC2 is "1".
     ''' Cells(0) to Cells(5) Tags become FlagN4, Amtpayble, AmtPaid, Amtdue, FlagN1 and FlagC1, and
     ''' Cells(6).Tag the issue date. All queued records go through one Insert.
     ''' </summary>
@@ -556,12 +558,12 @@ Public Class Frm_Cos
         ShareLedgerFolio_Bll = New ShareLedgerFolio_BLL
         For i_row As Integer = 0 To grd_shareSplit.Rows.Count - 1
             If grd_shareSplit.Rows(i_row).Cells(0).Value = True Then
-                If grd_shareSplit.Rows(i_row).Cells(1).Value = True Then
-                    ShareLedgerFolio_Bll.DataShareLedgerFolio.Id = CLng(grd_shareSplit.Rows(i_row).Cells(7).Value)
+                If Not grd_shareSplit.Rows(i_row).Tag Is Nothing Then
+                    ShareLedgerFolio_Bll.DataShareLedgerFolio.Id = CLng(grd_shareSplit.Rows(i_row).Tag)
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.FlagN2 = Prev_FolioNo
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.FlagC2 = "1"
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.AuthcapialMasterId = curAuthcapid
-                    ShareLedgerFolio_Bll.DataShareLedgerFolio.ShareAllotmentId = CLng(grd_shareSplit.Rows(i_row).Tag)
+                    ShareLedgerFolio_Bll.DataShareLedgerFolio.ShareAllotmentId = CLng(grd_shareSplit.Rows(i_row).Cells(7).Value)
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.ApplicantMasterId = ApplmaID
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.FolioNo = CStr(grd_shareSplit.Rows(i_row).Cells(4).Value)
                     ShareLedgerFolio_Bll.DataShareLedgerFolio.CertificNo = CStr(grd_shareSplit.Rows(i_row).Cells(5).Value)
