@@ -55,7 +55,17 @@ Public Class Frm_DeleteComp
         If lvw_list.CheckedItems.Count > 0 Then
             Dim I As DialogResult = MessageBox.Show("Are you sure you want to delete Company ?", _msgCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If I = Windows.Forms.DialogResult.OK Then
-                DeleteCompany()
+                Try
+                    DeleteCompany()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, _msgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Finally
+                    Me.Cursor = Cursors.Default
+                    If dal_BackUp_Delete IsNot Nothing Then
+                        dal_BackUp_Delete.Dispose()
+                        dal_BackUp_Delete = Nothing
+                    End If
+                End Try
             End If
             Exit Sub
         Else
@@ -125,7 +135,7 @@ Public Class Frm_DeleteComp
     Delegate Sub Del()
     ''' <summary>
     ''' The load touches controls, so it is marshalled onto the UI thread. Invoke blocks the worker
-    ''' until the load ends, and any exception is swallowed.
+    ''' until the load ends, and any exception is shown to the user.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -137,6 +147,7 @@ Public Class Frm_DeleteComp
                 Dim arr As IAsyncResult = Me.BeginInvoke(New Del(AddressOf LoadCompanyList))
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, _msgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
