@@ -124,6 +124,7 @@ Public Class Frm_Designationmas
                     objWait.Close()
                     MessageBox.Show("Designation Saved Sucessfully", AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
+                    objWait.Close()
                     Dim a As DialogResult
                     a = MessageBox.Show(oVerror.DatabaseError, AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
