@@ -173,8 +173,12 @@ Partial Public Class Frm_DirectorMas
         ClsObj_DirectMas.Data_DirectMaster.DesignationID = CType(cmbMainOccupation.SelectedValue, Integer)
         ClsObj_DirectMas.Data_DirectMaster.PAN = CType(txtpan.Text, String)
         ClsObj_DirectMas.Data_DirectMaster.PassPortNo = CType(txtPassport.Text, String)
-        ' DOB is taken from the picker's Value whether or not the picker is checked.
-        ClsObj_DirectMas.Data_DirectMaster.DOB = CType(UtilHelper.DateToNumber(dtpDOB.Value), Int64)
+        ' DOB is taken from the picker's Value only when the picker is checked; otherwise it is 0.
+        If dtpDOB.Checked = True Then
+            ClsObj_DirectMas.Data_DirectMaster.DOB = CType(UtilHelper.DateToNumber(dtpDOB.Value), Int64)
+        Else
+            ClsObj_DirectMas.Data_DirectMaster.DOB = 0
+        End If
         If dtpResignation.Checked = True Then
             ClsObj_DirectMas.Data_DirectMaster.DateResignation = CType(UtilHelper.DateToNumber(dtpResignation.Value), Double)
         Else
