@@ -52,7 +52,7 @@ Partial Public Class frm_FinancialTagging
             For i2 = 0 To list.Count - 1
                 ' Only the cell text is trimmed, so a list entry with surrounding spaces never
                 ' matches.
-                If list(i2).ToString.ToLower = CStr(AxSpreadsheet1.ActiveCell.Value).Trim.ToLower Then
+                If list(i2).ToString.ToLower = If(CStr(AxSpreadsheet1.ActiveCell.Value), "").Trim.ToLower Then
                     AxSpreadsheet1.ActiveSheet.Cells(iRow, _sectorID).Activate()
                     TagFromCell(e, AxSpreadsheet1.ActiveCell, r, p)
                     Exit Sub
@@ -81,8 +81,8 @@ Partial Public Class frm_FinancialTagging
 
             AxSpreadsheet1.ActiveSheet.Cells(row, _accNameColumn).Activate()
             For item = 0 To list.Count - 1
-                If list(item).ToString.ToLower = CStr(AxSpreadsheet1.ActiveCell.Value).Trim.ToLower _
-               Or CStr(AxSpreadsheet1.ActiveCell.Value).Trim.ToLower.Contains(list(item).ToString.ToLower) Then
+                If list(item).ToString.ToLower = If(CStr(AxSpreadsheet1.ActiveCell.Value), "").Trim.ToLower _
+               Or If(CStr(AxSpreadsheet1.ActiveCell.Value), "").Trim.ToLower.Contains(list(item).ToString.ToLower) Then
                     AxSpreadsheet1.ActiveSheet.Cells(row, _accType).Activate()
                     Dim bb As Boolean = True
                     Dim selectindex1 As Double = getFirstIndex(CStr(i), bb)
