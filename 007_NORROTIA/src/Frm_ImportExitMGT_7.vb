@@ -199,6 +199,15 @@ Public Class Frm_ImportExitMGT_7
         objDBCDirector = New DirectorMaster
         dsDirectorList = objDBCDirector.GetDirectorList(companyId)
         objDBCDirector = Nothing
+        htDirFromDB.Clear()
+        If Not dsDirectorList Is Nothing AndAlso Not dsDirectorList.Tables("director_master") Is Nothing Then
+            For Each directorRow As DataRow In dsDirectorList.Tables("director_master").Rows
+                Dim fullDirName As String = ApplicationFunction.FullName(ApplicationFunction.NullToDefault(directorRow("dFristName"), ""), ApplicationFunction.NullToDefault(directorRow("dMiddleName"), ""), ApplicationFunction.NullToDefault(directorRow("dLastName"), "")).Trim()
+                If fullDirName <> "" AndAlso Not htDirFromDB.Contains(fullDirName) Then
+                    htDirFromDB.Add(fullDirName, fullDirName)
+                End If
+            Next
+        End If
     End Sub
 #End Region
 
@@ -701,8 +710,8 @@ Public Class Frm_ImportExitMGT_7
                             MGT7.DataFormMGT7.TagId = ApplicationFunction.ConvertToStringBeforESAPI(drow("elementName"))
                             MGT7.DataFormMGT7.Fyear = fyear - 1
                             MGT7.AddDataFormMGT7()
+                            i += 1
                         End If
-                        i += 1
                     Next
                     If i > 0 Then
                         ' Uses the objException the form already holds; this method does not
@@ -828,7 +837,7 @@ Public Class Frm_ImportExitMGT_7
             Dim j As Integer = 1
             objException = BrasatiaException.BrasatiaException.getNewObject()
             _genInfoBLL = New GeneralInfo_BLL
-            If GetValueFromXML("CommonCurrency_StockUnit_Code" & CStr(j)) IsNot Nothing Then
+            If GetValueFromXML("CommonCurrency_StockUnit_Code" & CStr(j)) <> "" Then
                 j = 1
                 Do
                     _genInfoBLL.data_Tbl_detailsStock.Fyear = fyear - 1
