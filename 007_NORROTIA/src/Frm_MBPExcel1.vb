@@ -160,7 +160,8 @@ Public Class Frm_MBPExcel1
 
     ''' <summary>
     ''' DoWork runs on a pool thread, so InvokeRequired is True there. Invoke blocks the worker
-    ''' until LoadFormData finishes, and any exception it throws comes back here and is swallowed.
+    ''' until LoadFormData finishes, and any exception it throws comes back here and is reported
+    ''' through ReportLoadError.
     ''' The BeginInvoke path runs only when this method is called on the UI thread.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -171,8 +172,19 @@ Public Class Frm_MBPExcel1
             End If
             Dim asyncResult As IAsyncResult = Me.BeginInvoke(New LoadCallback(AddressOf LoadFormData))
         Catch ex As Exception
-
+            Me.Invoke(New Action(Of String)(AddressOf ReportLoadError), ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closes the wait window left open by a failed load and shows the error on the UI thread.
+    ''' </summary>
+    Private Sub ReportLoadError(ByVal message As String)
+        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then
+            frm.Close()
+            frm.Dispose()
+        End If
+        MessageBox.Show(message, msgBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     ''' <summary>
@@ -212,7 +224,7 @@ Public Class Frm_MBPExcel1
 
     ''' <summary>
     ''' Writes one sheet row per data row, starting at row 2, and overwrites cells in place. Sheet
-    ''' rows beyond the returned data are not cleared here. If the dataset or its table is missing,
+    ''' rows beyond the returned data are cleared up to the end of the used range. If the dataset or its table is missing,
     ''' the sheet is left as it is.
     ''' </summary>
     Private Sub LoadDoc()
@@ -333,6 +345,11 @@ Public Class Frm_MBPExcel1
                     count_of_row += 1
                 Next
 
+                Dim last_used_row As Integer = sepr.UsedRange.Row + sepr.UsedRange.Rows.Count - 1
+                If last_used_row >= count_of_row Then
+                    sepr.Range(count_of_row & ":" & last_used_row).ClearContents()
+                End If
+
                 Marshal.ReleaseComObject(docWp)
                 Marshal.ReleaseComObject(sepr)
             End If
@@ -355,7 +372,7 @@ Public Class Frm_MBPExcel1
     ''' <summary>
     ''' Opens the template in the frame and hides the title bar, toolbars and menus. It also
     ''' disables the Save, Save As, Print, Properties and Close file commands, so saving and
-    ''' exporting go through this form's buttons. If the open fails, the exception is swallowed.
+    ''' exporting go through this form's buttons. If the open fails, the error is shown to the user.
     ''' </summary>
     Public Sub OpenDocument()
         AxFramerControl5 = AxFramerControl4
@@ -363,7 +380,8 @@ Public Class Frm_MBPExcel1
         Try
             AxFramerControl5.Open(pathwordfile)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, msgBoxCaption, _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Me.AxFramerControl4.Select()
@@ -625,6 +643,11 @@ Public Class Frm_MBPExcel1
                 MessageBox.Show(msgBox_DeleteSuccessfully, msgBoxCaption, _
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+            Else
+                frm.Close()
+                Application.DoEvents()
+                MessageBox.Show(_BrasatiaException.DatabaseError, msgBoxCaption, _
+                            MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             DeleteSheetRows()
@@ -699,9 +722,9 @@ Public Class Frm_MBPExcel1
                 The_Coun_Row = The_Coun_Row + 1
 
                 If arb.CheckNull(sepr.Range(collf & irow).Value, Letter_A_vert).Trim.Length = 0 Then
-                    ' This message adds irow - 2, which is 0 for the first data row. The later
-                    ' messages add The_Coun_Row - 1, which is 1 for the same row.
-                    Dim result As DialogResult = (MessageBox.Show(msgBox_Empty_Name & (irow - 2), msgBoxCaption, _
+                    ' This message, like the later ones, adds The_Coun_Row - 1, which is 1 for the
+                    ' first data row.
+                    Dim result As DialogResult = (MessageBox.Show(msgBox_Empty_Name & (The_Coun_Row - 1), msgBoxCaption, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Error))
                     sepr.Range(collf & irow).Select()
                     Exit Function
@@ -870,7 +893,7 @@ Public Class Frm_MBPExcel1
 
 
                 ' Together, the comparisons below require ColDatePassing ≤ f1r ≤ collf ≤ C1p, and
-                ' also collf ≤ Letter_A_vert. The cell values are converted implicitly to Date.
+                ' also collf ≤ Letter_A_vert when that date is present. The cell values are converted implicitly to Date.
                 ' Example: passing on the 1st, selling on the 5th, collf on the 10th and C1p on
                 ' the 12th passes.
                 Dim DATE1 As Date = sepr.Range(ColDatePassing & irow).Value
@@ -914,6 +937,7 @@ Public Class Frm_MBPExcel1
                     Exit Function
                 End If
 
+                If arb.CheckNull(sepr.Range(Letter_A_vert & irow).Value, Letter_A_vert).ToString.Trim.Length() > 0 Then
                 Dim Date9 As Date = sepr.Range(Letter_A_vert & irow).Value
                 Dim Date10 As Date = sepr.Range(collf & irow).Value
 
@@ -927,6 +951,7 @@ Public Class Frm_MBPExcel1
                                 MessageBoxButtons.OK, MessageBoxIcon.Error))
                     sepr.Range(Letter_A_vert & irow).Select()
                     Exit Function
+                End If
                 End If
             Else
                 ' A sheet with no entries returns False without showing a message. Otherwise the
@@ -952,8 +977,8 @@ Public Class Frm_MBPExcel1
         Try
 
             For c_row = 2 To The_Coun_Row
-                ' A row that throws is skipped without calling AddFrom_MBP, and the loop goes on
-                ' with the next row.
+                ' A row that throws stops the loop, and the exception goes back to the caller
+                ' so that Insert is not called.
                 Try
                     ' Column C1Z carries the id that LoadDoc wrote. Rows typed in by the user have
                     ' whatever the cell holds there.
@@ -1019,12 +1044,12 @@ Public Class Frm_MBPExcel1
                     _Reg_MBP_BLL.Data_From_MBP.Sing = arb.CheckNull(sepr.Range(C1Y & c_row).Value, Letter_A_vert)
                     _Reg_MBP_BLL.AddFrom_MBP()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             Next
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 #End Region
@@ -1058,9 +1083,14 @@ Public Class Frm_MBPExcel1
 
             _Reg_MBP_BLL = New W23ACBLL.Reg_MBP_BLL
 
-            add_file1()
+            Dim bufferError As String = Nothing
+            Try
+                add_file1()
+            Catch ex As Exception
+                bufferError = ex.Message
+            End Try
 
-            ' The references are released after add_file1 has read every cell, because Insert does
+            ' The references are released after add_file1 returns or fails, because Insert does
             ' not touch the sheet.
             Marshal.ReleaseComObject(docWp)
             Marshal.ReleaseComObject(sepr)
@@ -1069,7 +1099,13 @@ Public Class Frm_MBPExcel1
 
             ' A return above zero counts as success. LoadDoc then rewrites the sheet so ids from
             ' the database reach column C1Z.
-            If _Reg_MBP_BLL.Insert(dg_LocalName, _BrasatiaException) > 0 Then
+            If bufferError IsNot Nothing Then
+                frm.Close()
+                Application.DoEvents()
+
+                MessageBox.Show(bufferError, msgBoxCaption, _
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ElseIf _Reg_MBP_BLL.Insert(dg_LocalName, _BrasatiaException) > 0 Then
                 LoadData_From_MPB()
                 LoadDoc()
                 frm.Close()
@@ -1084,6 +1120,11 @@ Public Class Frm_MBPExcel1
                 Dim result As DialogResult = (MessageBox.Show(_BrasatiaException.DatabaseError, msgBoxCaption, _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error))
             End If
+        Else
+            Marshal.ReleaseComObject(docWp)
+            Marshal.ReleaseComObject(sepr)
+            docWp = Nothing
+            sepr = Nothing
         End If
         _Reg_MBP_BLL = Nothing
         frm.Dispose()
@@ -1097,7 +1138,8 @@ Public Class Frm_MBPExcel1
 
     ''' <summary>
     ''' Exports the frame's current workbook. It is saved under a GUID name in the startup folder,
-    ''' so repeated exports never share a file name, and then copied over the path the user chose.
+    ''' so repeated exports never share a file name, then copied over the path the user chose and
+    ''' deleted.
     ''' </summary>
     Private Sub btn_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_export.Click
         Dim dlg As New SaveFileDialog
@@ -1115,6 +1157,11 @@ Public Class Frm_MBPExcel1
                 xyz = Guid.NewGuid.ToString
                 AxFramerControl5.Save(System.Windows.Forms.Application.StartupPath & "\" & xyz & ExcelFileExtension, True, Type.Missing, Type.Missing)
                 System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & "\" & xyz & ExcelFileExtension, dlg.FileName, True)
+                ' The framer may keep the saved file open; then it stays, and the export still succeeds.
+                Try
+                    System.IO.File.Delete(System.Windows.Forms.Application.StartupPath & "\" & xyz & ExcelFileExtension)
+                Catch ex As Exception
+                End Try
 
             Catch ex As Exception
                 Dim result As DialogResult = MessageBox.Show(ex.Message)
