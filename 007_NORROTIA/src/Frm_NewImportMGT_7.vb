@@ -530,7 +530,7 @@ Public Class Frm_NewImportMGT_7
     ''' </summary>
     Private Sub ImportGetDatagmt7()
 
-        Dim cntr As Integer = 1004001
+        Dim cntr As Integer = 4004001
         If dsPassData IsNot Nothing Then
             If dsPassData.Tables("Cellname_Target") IsNot Nothing Then
                 ' This select only tests that FII rows exist; the loop below selects the whole
@@ -619,10 +619,8 @@ Public Class Frm_NewImportMGT_7
                             objFormMGT7.DataFormMGT7.TagId = NVL(dr2("CommanF"))
                             objFormMGT7.DataFormMGT7.Fyear = fyear
                             objFormMGT7.AddDataFormMGT7()
+                            cntr += 1
                         End If
-                        ' Counts every row walked, matched or not, so the check below passes
-                        ' whenever the table has at least one row.
-                        cntr += 1
                     Next
                     If cntr > 4001001 Then
                         ' Passes the objBrasatiaExp left by the last routine that set it; this
