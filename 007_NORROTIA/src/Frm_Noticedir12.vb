@@ -808,7 +808,7 @@ lv:
                         End If
                         WebUtilCs.PdfConverter.ConvertWordToPdf(tempdocfile, broc)
 
-                        Dim frmDSC As New WebUtilCs.SignPDFNew.frm_PdfSign
+                        Using frmDSC As New WebUtilCs.SignPDFNew.frm_PdfSign
                         frmDSC.SendOption(broc, SaveAsFile.FileName, 2)
                         Dim res As DialogResult = frmDSC.ShowDialog
                         If frmDSC.IsProcessdone Then
@@ -816,6 +816,7 @@ lv:
                                 Dim p As Process = Process.Start(SaveAsFile.FileName)
                             End If
                         End If
+                        End Using
                     Catch ex As Exception
 
                     End Try
