@@ -123,11 +123,12 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
                     fMGT7Insert = FormMGT7Detail
                     ' CDbl throws if DataInput is not numeric. The value "1" or "1.0" checks yes,
                     ' while "0", "2" or "" (the last one throws) do not. Unchecking rbnyes by
-                    ' itself does not check rbno.
+                    ' itself does not check rbno, so rbno is checked explicitly.
                     If CDbl(FormMGT7Detail.DataInput) = 1 Then
                         rbnyes.Checked = True
                     Else
                         rbnyes.Checked = False
+                        rbno.Checked = True
                     End If
                     ' Only the yes button's Tag receives the record Id.
                     rbnyes.Tag = FormMGT7Detail.Id
