@@ -76,8 +76,8 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
     ''' only that thread may do so.
     ''' </summary>
     Private Sub bgw_DataLoad_Preference2_DoWork(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyDown, cmdRefresh.Click, bgw_DataLoad_Preference2.DoWork
-        ' Any exception raised while dispatching is caught and discarded, so no message is shown
-        ' and the boxes keep their previous contents.
+        ' Any exception raised while dispatching is caught and reported in a message box, and
+        ' the boxes keep their previous contents.
         Try
             If Me.InvokeRequired Then
                 ' Reached from DoWork, which runs on a worker thread. Invoke is synchronous, so
@@ -94,7 +94,7 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, msgHeading, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -204,6 +204,7 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
             txtFace_value_before_split.Text = objStocksplit.facevaluebdeforsplit
             txtFace_value_after_split.Text = objStocksplit.facevalueaftersplit
         End If
+        objStocksplit.Dispose()
         objStocksplit = Nothing
     End Sub
     ''' <summary>
