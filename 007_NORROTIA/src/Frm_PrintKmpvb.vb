@@ -90,13 +90,14 @@ Public Class Frm_PrintKmpvb
                                     Diagnostics.Process.Start(objsave.FileName)
                                 End If
                             End If
+                            ObjS.Dispose()
 
                         Catch ex As Exception
-
+                            MessageBox.Show(ex.Message)
                         End Try
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
 
             End If
@@ -158,7 +159,7 @@ Public Class Frm_PrintKmpvb
         If Me.cmb_DigiSignBy.SelectedIndex >= 0 Then
 
             ' CInt needs a numeric stored value; the "0" default looks up WHOS_ID=0.
-            digisignby = getdindetail(CInt(Me.cmb_DigiSignBy.ItemData1(Me.cmb_DigiSignBy.SelectedIndex)))
+            digisignby = getdindetail(CInt(Me.cmb_DigiSignBy.ItemData(Me.cmb_DigiSignBy.SelectedIndex)))
         End If
 
     End Sub
