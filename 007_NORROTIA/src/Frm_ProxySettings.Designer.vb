@@ -110,7 +110,7 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox2.LeaveFocusColor = System.Drawing.Color.White
         Me.WebTextBox2.LeaveForeColor = System.Drawing.Color.Black
         Me.WebTextBox2.ListView = Nothing
-        Me.WebTextBox2.Location = New System.Drawing.Point(176, 32)
+        Me.WebTextBox2.Location = New System.Drawing.Point(176, 80)
         Me.WebTextBox2.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.WebTextBox2.MandatoryField = False
         Me.WebTextBox2.Max = New Decimal(New Integer() {0, 0, 0, 0})
@@ -119,6 +119,7 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox2.Name = "WebTextBox2"
         Me.WebTextBox2.OnEnterBackMoveFocus = False
         Me.WebTextBox2.OnLeftRightMoveFocus = False
+        Me.WebTextBox2.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.WebTextBox2.Precision = WebControl.WebTextBox.PRECISION_SETTINGS.None
         Me.WebTextBox2.RegularExpression = Nothing
         Me.WebTextBox2.RegularExpressionErrorMessage = Nothing
@@ -147,7 +148,7 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox1.LeaveFocusColor = System.Drawing.Color.White
         Me.WebTextBox1.LeaveForeColor = System.Drawing.Color.Black
         Me.WebTextBox1.ListView = Nothing
-        Me.WebTextBox1.Location = New System.Drawing.Point(32, 80)
+        Me.WebTextBox1.Location = New System.Drawing.Point(32, 32)
         Me.WebTextBox1.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.WebTextBox1.MandatoryField = False
         Me.WebTextBox1.Max = New Decimal(New Integer() {0, 0, 0, 0})
@@ -216,7 +217,7 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox3.LeaveFocusColor = System.Drawing.Color.White
         Me.WebTextBox3.LeaveForeColor = System.Drawing.Color.Black
         Me.WebTextBox3.ListView = Nothing
-        Me.WebTextBox3.Location = New System.Drawing.Point(176, 80)
+        Me.WebTextBox3.Location = New System.Drawing.Point(176, 32)
         Me.WebTextBox3.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.WebTextBox3.MandatoryField = False
         Me.WebTextBox3.Max = New Decimal(New Integer() {0, 0, 0, 0})
@@ -262,7 +263,7 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox4.LeaveFocusColor = System.Drawing.Color.White
         Me.WebTextBox4.LeaveForeColor = System.Drawing.Color.Black
         Me.WebTextBox4.ListView = Nothing
-        Me.WebTextBox4.Location = New System.Drawing.Point(32, 32)
+        Me.WebTextBox4.Location = New System.Drawing.Point(32, 80)
         Me.WebTextBox4.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.WebTextBox4.MandatoryField = False
         Me.WebTextBox4.Max = New Decimal(New Integer() {0, 0, 0, 0})
@@ -271,7 +272,6 @@ Partial Class Frm_ProxySettings
         Me.WebTextBox4.Name = "WebTextBox4"
         Me.WebTextBox4.OnEnterBackMoveFocus = False
         Me.WebTextBox4.OnLeftRightMoveFocus = False
-        Me.WebTextBox4.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.WebTextBox4.Precision = WebControl.WebTextBox.PRECISION_SETTINGS.None
         Me.WebTextBox4.RegularExpression = Nothing
         Me.WebTextBox4.RegularExpressionErrorMessage = Nothing
