@@ -60,24 +60,24 @@ Public Class Frm_ProxySettings
     End Function
 
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
-        If WebTextBox1.Text.Trim() = "" And WebTextBox2.Text.Trim() = "" Then
+        If WebTextBox3.Text.Trim() = "" And WebTextBox4.Text.Trim() = "" Then
         Else
-            If WebTextBox1.Text.Trim() <> "" Then
-                If Not IsValidPort(WebTextBox1.Text) Then
+            If WebTextBox3.Text.Trim() <> "" Then
+                If Not IsValidPort(WebTextBox3.Text) Then
                     MessageBox.Show("Port Value must be numeric")
-                    WebTextBox1.Focus()
+                    WebTextBox3.Focus()
                     Return
                 End If
             Else
                 MessageBox.Show("Port Value must be numeric")
-                WebTextBox1.Focus()
+                WebTextBox3.Focus()
                 Return
 
             End If
 
-            If WebTextBox2.Text.Trim() = "" Then
+            If WebTextBox4.Text.Trim() = "" Then
                 MessageBox.Show("Please fill in user name for proxy setting")
-                WebTextBox2.Focus()
+                WebTextBox4.Focus()
                 Return
             End If
 
@@ -87,7 +87,6 @@ Public Class Frm_ProxySettings
         Dim strProxyPath As String = Application.StartupPath & "\SystemData\ProxySettings.xml"
         If System.IO.File.Exists(strProxyPath) Then
             Try
-                System.IO.File.Delete(strProxyPath)
                 'method to create the new Proxy settting xml file on path
                 Dim dlg As DialogResult
                 If createProxyXml() Then dlg = MessageBox.Show("Proxy Settings changed successfully")
@@ -120,15 +119,23 @@ Public Class Frm_ProxySettings
             builder.Append(vbCrLf & vbTab & vbTab & "<proxyusername>" & System.Security.SecurityElement.Escape(WebTextBox4.Text.Trim()) & "</proxyusername>")
             builder.Append(vbCrLf & vbTab & "</Settings>" & vbCrLf & "</Proxy>")
 
-            Dim write As New System.IO.StreamWriter(Application.StartupPath & "\SystemData\ProxySettings.xml")
+            Dim strPath As String = Application.StartupPath & "\SystemData\ProxySettings.xml"
+            Dim strTempPath As String = strPath & ".tmp"
+            Dim write As New System.IO.StreamWriter(strTempPath)
             write.Write(builder.ToString())
             write.Close()
             write.Dispose()
+            If System.IO.File.Exists(strPath) Then
+                System.IO.File.Replace(strTempPath, strPath, Nothing)
+            Else
+                System.IO.File.Move(strTempPath, strPath)
+            End If
             Return True
 
         Catch ex As Exception
             Dim dlg As DialogResult
             dlg = MessageBox.Show("Error creating the proxy setting file")
+            Throw
         End Try
     End Function
 

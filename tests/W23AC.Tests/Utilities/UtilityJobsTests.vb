@@ -134,15 +134,15 @@ Namespace Utilities
             Dim folder As String = Path.Combine(Application.StartupPath, "SystemData")
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
             Dim form = Open(Of Frm_ProxySettings)()
-            Field(Of TextBox)(form, "WebTextBox1").Text = "8080"
-            Field(Of TextBox)(form, "WebTextBox2").Text = "proxyuser"
-            Field(Of TextBox)(form, "WebTextBox4").Text = "127.0.0.1"
+            Field(Of TextBox)(form, "WebTextBox3").Text = "8080"
+            Field(Of TextBox)(form, "WebTextBox4").Text = "proxyuser"
+            Field(Of TextBox)(form, "WebTextBox1").Text = "127.0.0.1"
             Field(Of Button)(form, "btn_Save").PerformClick()
             form.Close()
             Assert.Equal({"Proxy Settings changed successfully"}, m_Messages.ToArray())
             form = Open(Of Frm_ProxySettings)()
-            Assert.Equal("8080", Field(Of TextBox)(form, "WebTextBox1").Text)
-            Assert.Equal("127.0.0.1", Field(Of TextBox)(form, "WebTextBox4").Text)
+            Assert.Equal("8080", Field(Of TextBox)(form, "WebTextBox3").Text)
+            Assert.Equal("127.0.0.1", Field(Of TextBox)(form, "WebTextBox1").Text)
             form.Close()
             Directory.Delete(folder, True)
         End Sub
