@@ -68,7 +68,7 @@ Public Class Frm_RestoreDeleteComp
 
     ''' <summary>
     ''' Builds one LIKE query over user tables from the checked items and passes it to
-    ''' RestoreDeletedComp. For example, two items whose first column decrypts to A and B give "...
+    ''' RestoreDeletedComp. For example, two items whose first column is A and B give "...
     ''' where name like '%A%' or  name like '%B%' order by name".
     ''' </summary>
     Private Function RestoreDeleteComp() As String
@@ -86,10 +86,10 @@ Public Class Frm_RestoreDeleteComp
             ' srno separates the first item, which completes the opening pattern, from later ones,
             ' which each add an OR clause.
             If srno = 0 Then
-                command = command & objEve.DecryptQueryString(itm.SubItems(0).Text, "DECRYPT_KEY_PLACEHOLDER")
+                command = command & itm.SubItems(0).Text
 
             Else
-                command = command & "%' or  name like '%" & objEve.DecryptQueryString(itm.SubItems(0).Text, "DECRYPT_KEY_PLACEHOLDER")
+                command = command & "%' or  name like '%" & itm.SubItems(0).Text
 
             End If
             srno = srno + 1
@@ -97,7 +97,9 @@ Public Class Frm_RestoreDeleteComp
         command = command & "%' order by name "
         ' A positive count reloads both lists before the message is shown; the cursor is reset on
         ' both branches.
-        If objRestoreBLL.RestoreDeletedComp(command) > 0 Then
+        Dim restoredCount = objRestoreBLL.RestoreDeletedComp(command)
+        objRestoreBLL.Dispose()
+        If restoredCount > 0 Then
             RestoreCompany()
             Me.Cursor = Cursors.Default
 
@@ -134,7 +136,13 @@ Public Class Frm_RestoreDeleteComp
             Select Case vasdas
                 Case DialogResult.Yes
 
-                    RestoreDeleteComp()
+                    Try
+                        RestoreDeleteComp()
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message, msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Finally
+                        Me.Cursor = Cursors.Default
+                    End Try
             End Select
         Else
             MessageBox.Show("Your have not selected any company", msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -146,12 +154,14 @@ Public Class Frm_RestoreDeleteComp
 
     ''' <summary>
     ''' KeyPreview is set in the designer, so the form sees keys before the focused control. KeyCode
-    ''' ignores modifiers, so C closes the form with or without Alt.
+    ''' ignores modifiers, so Alt is checked separately and only Alt+C closes the form.
     ''' </summary>
     Private Sub Frm_RestoreDeleteComp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.C
-                Close()
+                If e.Alt Then
+                    Close()
+                End If
         End Select
 
     End Sub
@@ -160,7 +170,7 @@ Public Class Frm_RestoreDeleteComp
     Private Delegate Sub WorkOnDelegateUI()
     ''' <summary>
     ''' Invoke blocks the worker until RestoreCompany finishes on the UI thread. Any exception is
-    ''' caught and dropped, leaving the lists empty with no message.
+    ''' caught and its message shown; the lists stay empty.
     ''' </summary>
     Private Sub Frm_RestoreDeleteComp_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -172,7 +182,7 @@ Public Class Frm_RestoreDeleteComp
                 Dim ar As IAsyncResult = Me.BeginInvoke(d)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
