@@ -176,7 +176,7 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' <summary>
     ''' One handler serves three events: a key press reaching the form, the save button, and the
     ''' worker's DoWork started at load. Every path ends with Save_data running on the UI thread,
-    ''' and exceptions raised while scheduling it are caught and ignored.
+    ''' and exceptions raised while scheduling it are caught and shown in a message box.
     ''' </summary>
     Private Sub backgroundWorker1_DoWork(ByVal sender As Object, ByVal e As EventArgs) Handles Me.KeyDown, btn_save.Click, backgroundWorker1.DoWork
         Try
@@ -192,6 +192,7 @@ Partial Public Class Frm_ShareCapital_MGT_7
                 BeginInvoke(New delegate_no_params(AddressOf Save_data))
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -223,7 +224,8 @@ Partial Public Class Frm_ShareCapital_MGT_7
             txt_face_before_Split.Text = SplitFrm.facevaluebdeforsplit
             txt_face_after_split.Text = SplitFrm.facevalueaftersplit
         End If
-        ' Drops the local reference once the four values have been read back.
+        ' Disposes the dialog and drops the local reference once the four values have been read back.
+        SplitFrm.Dispose()
         SplitFrm = Nothing
 
     End Sub
@@ -234,13 +236,13 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' </summary>
     Private Sub txt_director_emolument_TextChanged(sender As Object, e As EventArgs) Handles txt_director_emolument.TextChanged
         ' The auditors' total adds the current-year emolument fields with no deduction taken off.
-        txt_total_emloument_to_auditors.Text = Val(txt_director_emolument.Text) + Val(txt_employmt_benifits.Text) + Val(txt_employmt_benifits.Text) + Val(txt_consultancy_benifits.Text) +
+        txt_total_emloument_to_auditors.Text = Val(txt_director_emolument.Text) + Val(txt_employmt_benifits.Text) + Val(txt_consultancy_benifits.Text) +
             Val(txt_medical_benefit.Text) + Val(txt_contributon_to_pension.Text) + Val(txt_pension_scheme.Text) +
             Val(txt_compenesation_for_loss_office.Text) + Val(txt_auditrs_remuneration.Text) + Val(txt_aggreagate_emolument.Text) + Val(txt_pro_taxation_emolument.Text)
         ' The net total is that same sum less the four current-year deduction fields, and unlike
         ' the prior-year formula it has no short-term bonus term. For example, a sum of 500 with
         ' deductions of 40 and 60 gives 400.
-        txt_total_emoluments.Text = Val(txt_director_emolument.Text) + Val(txt_employmt_benifits.Text) + Val(txt_employmt_benifits.Text) + Val(txt_consultancy_benifits.Text) +
+        txt_total_emoluments.Text = Val(txt_director_emolument.Text) + Val(txt_employmt_benifits.Text) + Val(txt_consultancy_benifits.Text) +
             Val(txt_medical_benefit.Text) + Val(txt_contributon_to_pension.Text) + Val(txt_pension_scheme.Text) +
             Val(txt_compenesation_for_loss_office.Text) + Val(txt_auditrs_remuneration.Text) + Val(txt_aggreagate_emolument.Text) + Val(txt_pro_taxation_emolument.Text) -
                      (Val(txt_compensation_from_employment.Text) + Val(txt_gain_from_ISO.Text) + Val(txt_gain_from_SDA.Text) +
