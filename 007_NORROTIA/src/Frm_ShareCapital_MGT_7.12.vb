@@ -20,26 +20,26 @@ Partial Public Class Frm_ShareCapital_MGT_7
         ' Val reads the leading number of each box and gives 0 for a blank or non-numeric
         ' entry. For example, CMN_49_0 = "1000" with every other box blank gives
         ' TotalPreference1 = 1000.
-        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
+        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
         ' The net figure is the same sum of increases less the four reduction boxes. For
         ' example, CMN_49_0 = "1000" and CMN_75_0 = "200", with the rest blank, give 1000 -
         ' 200 = 800.
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
     ''' <summary>
     ''' Runs when CMN_69_0 changes and performs the same recalculation as the CMN_65_0 handler.
     ''' </summary>
     Private Sub Cal_Total_issued_capital_fully_paid_up_1_paid(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMN_69_0.TextChanged
-        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
     ''' <summary>
     ''' Runs when CMN_73_0 changes. The formulas here must stay identical to the other increase
     ''' handlers, or the totals will differ depending on which box was edited last.
     ''' </summary>
     Private Sub Cal_Total_issued_capital_fully_paid_up_1_aud(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMN_73_0.TextChanged
-        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalPreference1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text)
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
     ''' <summary>
     ''' Runs when CMN_75_0 changes. Because the net total subtracts the reductions, it is
@@ -47,21 +47,21 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' </summary>
     Private Sub Cal_Total_Reduction_1_a(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMN_75_0.TextChanged
         TotalReduction1.Text = Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text)
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
     ''' <summary>
     ''' Runs when CMN_71_0 changes and repeats the reduction and net recalculation.
     ''' </summary>
     Private Sub Cal_Total_Reduction_1_b(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMN_71_0.TextChanged
         TotalReduction1.Text = Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text)
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
     ''' <summary>
     ''' Runs when CMN_67_0 changes and repeats the reduction and net recalculation.
     ''' </summary>
     Private Sub Cal_Total_Reduction_1_c(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMN_67_0.TextChanged
         TotalReduction1.Text = Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text)
-        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
+        TotalOrdinery1.Text = Val(CMN_49_0.Text) + Val(CMN_53_0.Text) + Val(CMN_57_0.Text) + Val(CMN_61_0.Text) + Val(CMN_63_0.Text) + Val(CMN_59_0.Text) + Val(CMN_55_0.Text) + Val(CMN_65_0.Text) + Val(CMN_69_0.Text) + Val(CMN_73_0.Text) - (Val(CMN_51_0.Text) + Val(CMN_75_0.Text) + Val(CMN_71_0.Text) + Val(CMN_67_0.Text))
     End Sub
 #End Region
 
@@ -71,9 +71,9 @@ Partial Public Class Frm_ShareCapital_MGT_7
     ''' </summary>
     Private Function Total_Word_Count_Check() As Boolean
         Total_Word_Count_Check = True
-        ' The inner checks run only when TxtName1's trimmed text is exactly 200 characters
-        ' long. Lengths here are character counts taken after trimming.
-        If TxtName1.Text.Trim.Length = 200 Then
+        ' The inner checks run whatever the length of TxtName1's trimmed text. Lengths here
+        ' are character counts taken after trimming.
+        If TxtName1.Text.Trim.Length >= 0 Then
             If TxtParticulars1.Text.Trim.Length > 200 Or TxtParticulars2.Text.Trim.Length > 200 Or TxtParticulars3.Text.Trim.Length > 200 Or CMN_73_0.Text.Trim.Length > 200 Then
                 TxtParticulars1.Focus()
                 ' Execution waits on the modal box until the user presses OK. The function
@@ -84,7 +84,7 @@ Partial Public Class Frm_ShareCapital_MGT_7
         End If
         ' The second group has the same form, keyed on TxtName2. Because the first group exits
         ' early, only one warning appears even when both groups fail.
-        If TxtName2.Text.Trim.Length = 200 Then
+        If TxtName2.Text.Trim.Length >= 0 Then
             If TxtParticulars4.Text.Trim.Length > 200 Or TxtParticulars5.Text.Trim.Length > 200 Or TxtParticulars6.Text.Trim.Length > 200 Or CMN_67_0.Text.Trim.Length > 200 Then
                 TxtName2.Focus()
                 Dim iResult As DialogResult = MessageBox.Show("Total Word Count Exceeded 200 Words", WN, MessageBoxButtons.OK, MessageBoxIcon.Stop)
