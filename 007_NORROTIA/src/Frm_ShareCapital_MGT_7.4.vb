@@ -52,8 +52,10 @@ Partial Public Class Frm_ShareCapital_MGT_7
                     rbnyes.Checked = True
                 Else
                     rbnyes.Checked = False
+                    rbno.Checked = True
                 End If
                 rbnyes.Tag = obj7.Id
+                rbno.Tag = obj7.Id
                 Exit For
             Next
         End If
