@@ -6,10 +6,10 @@ Partial Public Class Frm_ShareCapital_MGT_7
 
 
     ''' <summary>
-    ''' Runs on every TextChanged of txt_R03C1, so the whole reload repeats each time that box's
-    ''' text changes, not just once when the form opens.
+    ''' Runs once when the form loads, so the whole reload happens when the form opens and
+    ''' not each time a box's text changes.
     ''' </summary>
-    Private Sub gdo() Handles txt_R03C1.TextChanged
+    Private Sub gdo() Handles MyBase.Load
 
         ' With no list assigned, every control keeps whatever text it already has, and the radio
         ' button and the clearing step below are skipped as well.
