@@ -3,7 +3,8 @@ Partial Public Class Frm_ShareHolding
 
     ''' <summary>
     ''' Keeps the shareholding form's totals in step with its figures: each TextChanged handler
-    ''' re-reads every box in one total's formula with Val and writes the sum into that total's box.
+    ''' re-reads every box in one total's formula with Val (a total another handler wrote with
+    ''' ReadTotal) and writes the sum into that total's box.
     ''' Each total is recomputed in full from the current box values rather than adjusted by a
     ''' difference, so the handlers do not depend on the order in which they run. Writing a new
     ''' value into a total's Text raises that box's own TextChanged, which drives a second tier. The
@@ -177,19 +178,19 @@ Partial Public Class Frm_ShareHolding
         ' per input, share this formula, so it updates whether the user edits Total5TotalNoClm or
         ' a change cascades up from Col2_Total4BP or Col1_TotalNoClm. For example, 5 + 100 + 50
         ' gives "155".
-        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + Val(txt_Col2_GrandTotal4.Text) + Val(txt_Col1_GrandTotalNoClm.Text)
+        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal4.Text) + ReadTotal(txt_Col1_GrandTotalNoClm.Text)
 
     End Sub
     Private Sub txt_Col2_GrandTotal4_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col2_GrandTotal4.TextChanged
 
-        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + Val(txt_Col2_GrandTotal4.Text) + Val(txt_Col1_GrandTotalNoClm.Text)
+        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal4.Text) + ReadTotal(txt_Col1_GrandTotalNoClm.Text)
 
     End Sub
     Private Sub txt_Col1_GrandTotalNoClm_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col1_GrandTotalNoClm.TextChanged
 
         ' Runs after the TotalNoClm handler writes GrandTotalNoClm. An edit therefore travels from
         ' the input box to the Col1 grand total and then here, three handlers deep.
-        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + Val(txt_Col2_GrandTotal4.Text) + Val(txt_Col1_GrandTotalNoClm.Text)
+        txt_Col2_GrandTotal5HD.Text = Val(txt_Col2_Total5TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal4.Text) + ReadTotal(txt_Col1_GrandTotalNoClm.Text)
 
     End Sub
     Private Sub txt_Col2_Total3TotalNoClm_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col2_Total3TotalNoClm.TextChanged
@@ -197,57 +198,62 @@ Partial Public Class Frm_ShareHolding
         ' Combines Total3TotalNoClm, Col2_GrandTotal5 and Col1_GrandTotalBP. Editing
         ' Col1_Total3BP, for instance, rewrites GrandTotalBP, whose handler then recomputes this
         ' total.
-        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + Val(txt_Col2_GrandTotal5.Text) + Val(txt_Col1_GrandTotalBP.Text)
+        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal5.Text) + ReadTotal(txt_Col1_GrandTotalBP.Text)
 
     End Sub
     Private Sub txt_Col2_GrandTotal5_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col2_GrandTotal5.TextChanged
 
-        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + Val(txt_Col2_GrandTotal5.Text) + Val(txt_Col1_GrandTotalBP.Text)
+        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal5.Text) + ReadTotal(txt_Col1_GrandTotalBP.Text)
 
     End Sub
     Private Sub txt_Col1_GrandTotalBP_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col1_GrandTotalBP.TextChanged
 
-        ' Val reads the GrandTotalBP text that the BP handlers just wrote. That string came from a
-        ' Double, so a fractional result such as 2.5 is read back only if it was written with a
-        ' period as the decimal separator, since Val recognises no other.
-        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + Val(txt_Col2_GrandTotal5.Text) + Val(txt_Col1_GrandTotalBP.Text)
+        ' ReadTotal reads the GrandTotalBP text that the BP handlers just wrote. That string came
+        ' from a Double in the current culture, so a fractional result such as 2.5 is read back
+        ' whichever decimal separator the culture uses.
+        txt_Col2_GrandTotal3Total.Text = Val(txt_Col2_Total3TotalNoClm.Text) + ReadTotal(txt_Col2_GrandTotal5.Text) + ReadTotal(txt_Col1_GrandTotalBP.Text)
 
     End Sub
+    Private Function ReadTotal(ByVal s As String) As Double
+        Dim d As Double
+        If Double.TryParse(s, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return Val(s)
+    End Function
     Private Sub txt_Col3_Total1BP_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col3_Total1BP.TextChanged
 
         ' Col3_GrandTotal1 is Total1BP plus Col2_GrandTotal6 plus Col1_GrandTotalCP. Trace: with
         ' Total6BP at 20, setting Col2_Total6CP to 30 makes GrandTotal6 "50", whose handler lands
         ' here. With Total1BP at 10 and GrandTotalCP at 40, the result is "100".
-        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + Val(txt_Col2_GrandTotal6.Text) + Val(txt_Col1_GrandTotalCP.Text)
+        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + ReadTotal(txt_Col2_GrandTotal6.Text) + ReadTotal(txt_Col1_GrandTotalCP.Text)
 
     End Sub
     Private Sub txt_Col2_GrandTotal6_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col2_GrandTotal6.TextChanged
 
-        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + Val(txt_Col2_GrandTotal6.Text) + Val(txt_Col1_GrandTotalCP.Text)
+        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + ReadTotal(txt_Col2_GrandTotal6.Text) + ReadTotal(txt_Col1_GrandTotalCP.Text)
 
     End Sub
     Private Sub txt_Col1_GrandTotalCP_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col1_GrandTotalCP.TextChanged
 
-        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + Val(txt_Col2_GrandTotal6.Text) + Val(txt_Col1_GrandTotalCP.Text)
+        txt_Col3_GrandTotal1.Text = Val(txt_Col3_Total1BP.Text) + ReadTotal(txt_Col2_GrandTotal6.Text) + ReadTotal(txt_Col1_GrandTotalCP.Text)
 
     End Sub
     Private Sub txt_Col3_Total2BP_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col3_Total2BP.TextChanged
 
         ' Same three-part pattern for HD: Total2BP plus Col2_GrandTotal7 plus Col1_GrandTotalHD.
         ' For example, 5 + 25 + 70 gives "100".
-        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + Val(txt_Col2_GrandTotal7.Text) + Val(txt_Col1_GrandTotalHD.Text)
+        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + ReadTotal(txt_Col2_GrandTotal7.Text) + ReadTotal(txt_Col1_GrandTotalHD.Text)
 
     End Sub
     Private Sub txt_Col2_GrandTotal7_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col2_GrandTotal7.TextChanged
 
-        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + Val(txt_Col2_GrandTotal7.Text) + Val(txt_Col1_GrandTotalHD.Text)
+        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + ReadTotal(txt_Col2_GrandTotal7.Text) + ReadTotal(txt_Col1_GrandTotalHD.Text)
 
     End Sub
     Private Sub txt_Col1_GrandTotalHD_TextChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles txt_Col1_GrandTotalHD.TextChanged
 
         ' No handler in this class watches Col3_GrandTotal1 or Col3_GrandTotal2, so these two
         ' boxes are the last step of every cascade.
-        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + Val(txt_Col2_GrandTotal7.Text) + Val(txt_Col1_GrandTotalHD.Text)
+        txt_Col3_GrandTotal2.Text = Val(txt_Col3_Total2BP.Text) + ReadTotal(txt_Col2_GrandTotal7.Text) + ReadTotal(txt_Col1_GrandTotalHD.Text)
 
     End Sub
 
