@@ -68,10 +68,9 @@ Partial Public Class Frm_ShareHolding
         iTempValue = GenUtil.StrNumValue(DBFigures.FIGURE_FirstRow)
         Dim iStartRow As Integer = GenUtil.StrNumValue(DBFigures.FIGURE_FirstRow)
         For itemp As Integer = iStartRow To TotHoldEd
-            ' iTempValue is the row number shown in the message, not itemp. It starts at the first
+            ' The row number shown in the message is itemp. iTempValue starts at the first
             ' row and grows by one for each tSY6AACol cell longer than the FIGURE_16 value. For
-            ' example, with a first row of 5 and two long cells already seen, the message says Row
-            ' 6.
+            ' example, with a first row of 5 and two long cells already seen, iTempValue is 7.
             If ValidationUtil.NullToString(xlSheetCont.ActiveSheet.Range(DBTags.tSY6AACol & itemp).Value).Trim.Length > GenUtil.StrNumValue(DBFigures.FIGURE_16) Then
                 iTempValue = iTempValue + 1
             End If
@@ -82,7 +81,7 @@ Partial Public Class Frm_ShareHolding
                 ' This column uses Check_XbrlTextbox, while the two checks below use
                 ' Check_XbrlString.
                 If Not ValidationUtil.Check_XbrlTextbox(CStr(xlSheetCont.ActiveSheet.Range(DBTags.tSA1459 & itemp).Value)) Then
-                    msgString = "More than 16 characters entered at Row " & iTempValue - 1
+                    msgString = "More than 16 characters entered at Row " & itemp
                     Msgretyr = MessageBox.Show(msgString, GenConst.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                     'impament tab active
                     tabAdditionalItems.SelectedTab = tabAddInfo
@@ -98,7 +97,7 @@ Partial Public Class Frm_ShareHolding
             End Try
             Try
                 If Not ValidationUtil.Check_XbrlString(CStr(xlSheetCont.ActiveSheet.Range(DBTags.tSY6B5Y & itemp).Value)) Then
-                    msgString = "More than 16 characters entered at Row " & iTempValue - 1
+                    msgString = "More than 16 characters entered at Row " & itemp
                     Msgretyr = MessageBox.Show(msgString, GenConst.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                     'impament tab active
                     tabAdditionalItems.SelectedTab = tabAddInfo
@@ -112,7 +111,7 @@ Partial Public Class Frm_ShareHolding
             End Try
             Try
                 If Not ValidationUtil.Check_XbrlString(CStr(xlSheetCont.ActiveSheet.Range(DBTags.tSY6B5Z & itemp).Value)) Then
-                    msgString = "More than 16 characters entered at Row " & iTempValue - 1
+                    msgString = "More than 16 characters entered at Row " & itemp
                     Msgretyr = MessageBox.Show(msgString, GenConst.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                     'impament tab active
                     tabAdditionalItems.SelectedTab = tabAddInfo
@@ -138,6 +137,7 @@ Partial Public Class Frm_ShareHolding
             ' returned result is not used.
             frmOpt.SendOption(DBTags.tSY6Option, "")
             Dim ds As DialogResult = frmOpt.ShowDialog()
+            frmOpt.Dispose()
             frmOpt = Nothing
         End If
     End Sub
