@@ -202,7 +202,7 @@ Partial Public Class Frm_ShareHolding
         Me.guk(Me.GupTitleB14Txt.Tag.ToString & Me.GupTotalSharesB3Txt.Tag.ToString, Me.ShareB3Row14Txt)
         Me.guk(Me.GupTitleB15Txt.Tag.ToString & Me.GupTotalSharesB3Txt.Tag.ToString, Me.ShareB3Row15Txt)
 
-        Me.guk(Me.GupTitleB02Txt.Tag.ToString & Me.GupTotalSharesB4Txt.Tag.ToString, Me.AbsDolDateCount2wTxt)
+        Me.guk(Me.GupTitleB02Txt.Tag.ToString & Me.GupTotalSharesB4Txt.Tag.ToString, Me.ShareB4Row02Txt)
         ' In the B4 column the row boxes follow the label numbers, ShareB4RowNN for GupTitleBNN,
         ' in the same row order as B3.
         Me.guk(Me.GupTitleB04Txt.Tag.ToString & Me.GupTotalSharesB4Txt.Tag.ToString, Me.ShareB4Row04Txt)

@@ -235,6 +235,7 @@ Partial Class Frm_ShareHolding
     Friend WithEvents ShareB3Row14Txt As New TextBox
     Friend WithEvents ShareB3Row15Txt As New TextBox
     Friend WithEvents ShareB3Row16Txt As New TextBox
+    Friend WithEvents ShareB4Row02Txt As New TextBox
     Friend WithEvents ShareB4Row03Txt As New TextBox
     Friend WithEvents ShareB4Row04Txt As New TextBox
     Friend WithEvents ShareB4Row05Txt As New TextBox
