@@ -172,7 +172,7 @@ Partial Public Class Frm_ShareHolding
         Me.guj(Me.lbl_ShareRow29.Tag.ToString & Me.lbl_ShareCol7.Tag.ToString, Me.txt_Share_R29_C7)
         Me.guj(Me.lbl_ShareRow30.Tag.ToString & Me.lbl_ShareCol7.Tag.ToString, Me.txt_Share_R30_C7)
         Me.guj(Me.lbl_ShareRow31.Tag.ToString & Me.lbl_ShareCol7.Tag.ToString, Me.txt_Share_R31_C7)
-        Me.guj(Me.lbl_ShareRow18.Tag.ToString & Me.lbl_ShareCol8.Tag.ToString, Me.txt_Share_R14_C4)
+        Me.guj(Me.lbl_ShareRow18.Tag.ToString & Me.lbl_ShareCol8.Tag.ToString, Me.txt_Share_R18_C8)
         ' Column 8 pairs its row Tags with lbl_ShareCol8 and, like column 7, lists row 20 before
         ' row 19.
         Me.guj(Me.lbl_ShareRow20.Tag.ToString & Me.lbl_ShareCol8.Tag.ToString, Me.txt_Share_R20_C8)

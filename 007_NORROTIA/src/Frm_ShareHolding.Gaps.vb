@@ -830,6 +830,7 @@ Partial Class Frm_ShareHolding
     Friend WithEvents txt_Share_R19_C5 As New TextBox
     Friend WithEvents txt_Share_R19_C6 As New TextBox
     Friend WithEvents txt_Share_R19_C7 As New TextBox
+    Friend WithEvents txt_Share_R18_C8 As New TextBox
     Friend WithEvents txt_Share_R19_C8 As New TextBox
     Friend WithEvents txt_Share_R20_C5 As New TextBox
     Friend WithEvents txt_Share_R20_C6 As New TextBox
