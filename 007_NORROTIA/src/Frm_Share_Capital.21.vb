@@ -16,10 +16,10 @@ Partial Public Class Frm_Share_Capital
     Private arrIdList As ArrayList
     Private arrRowList As ArrayList
 
-    Private Sub UpdateRows(sender As Object, e As System.EventArgs) Handles txtS_a.TextChanged
+    Private Sub UpdateRows(sender As Object, e As System.EventArgs) Handles txtS_a.TextChanged, txtS_b.TextChanged, txtS_c.TextChanged, txtS_d.TextChanged, txtS_e.TextChanged, txtS_f.TextChanged, txtS_g.TextChanged, txtS_h.TextChanged, txtS_i.TextChanged, txtS_j.TextChanged, txtS_k.TextChanged, txtS_l.TextChanged, txtS_m.TextChanged, txtS_n.TextChanged, txtS_o.TextChanged
         ' Adds boxes a through k and subtracts the sum of l through o; Val yields 0 for blank or
-        ' non-numeric text. For example, a=100, b=50 and l=30 give 120. It is recalculated only
-        ' when txtS_a's text changes.
+        ' non-numeric text. For example, a=100, b=50 and l=30 give 120. It is recalculated
+        ' whenever the text of any of boxes a through o changes.
         txtS_z.Text = Val(txtS_a.Text) + Val(txtS_b.Text) + Val(txtS_c.Text) + Val(txtS_d.Text) + Val(txtS_e.Text) + Val(txtS_f.Text) + Val(txtS_g.Text) + Val(txtS_h.Text) + Val(txtS_i.Text) + Val(txtS_j.Text) + Val(txtS_k.Text) - Val(Val(txtS_l.Text) + Val(txtS_m.Text) + Val(txtS_n.Text) + Val(txtS_o.Text))
     End Sub
 
@@ -39,7 +39,7 @@ Partial Public Class Frm_Share_Capital
                 ' 9 with 3 selected rows covers rows 9, 10 and 11.
                 For iCount = iRow To iRow + noOfRows - 1
                     Dim id As Integer
-                    id = CInt(IfNull(Me.sptable.ActiveSheet.Range("A" & iCount).Value, ""))
+                    id = CInt(Val(IfNull(Me.sptable.ActiveSheet.Range("A" & iCount).Value, "")))
                     ' Only rows with a positive id in column A need a database delete; every row
                     ' still goes into arrRowList so it is removed from the grid.
                     If id > 0 Then
