@@ -777,8 +777,8 @@ Partial Public Class Frm_Share_Capital
         ' lists.
         For i = 0 To DGV_Details_Of_Increase_Of_Share_Capital.Rows.Count - 1
 
-            fsa.DataSharedetais_MGT_7.Id = DGV_Details_Of_Increase_Of_Share_Capital.Rows(i).Cells(idxClassCol).Value.CtNull(0)
-            fsa.DataSharedetais_MGT_7.ClassName = DGV_Details_Of_Increase_Of_Share_Capital.Rows(i).Cells(idxClassName).Value.CtNull(0)
+            fsa.DataSharedetais_MGT_7.Id = DGV_Details_Of_Increase_Of_Share_Capital.Rows(i).Cells(idxClassCol1).Value.CtNull(0)
+            fsa.DataSharedetais_MGT_7.ClassName = DGV_Details_Of_Increase_Of_Share_Capital.Rows(i).Cells(idxClassName1).Value.CtNull(0)
             fsa.DataSharedetais_MGT_7.Type = "GeneralInfo"
             fsa.DataSharedetais_MGT_7.Fyear = fsb
 
