@@ -106,12 +106,12 @@ Partial Public Class Frm_Share_Capital
             ' Rows whose description in B is blank are skipped entirely, whatever their other
             ' cells contain.
             If CheckNull(CType(AxOWC11.ActiveSheet("B" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim.Length > 0 Then
-                ' Any exception raised while checking a row is swallowed, so that row counts as
-                ' passed and the loop goes on.
+                ' Any exception raised while checking a row is reported, and the method returns
+                ' False.
                 Try
 
                     ' E and F failures report a special character. C, G and D run the same check
-                    ' but report a need for numeric values.
+                    ' and also require non-blank values to be numeric.
                     If CheckSpecialChar(CType(AxOWC11.ActiveSheet("E" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False Then
 
                         Me.Cursor = Cursors.Default
@@ -135,7 +135,7 @@ Partial Public Class Frm_Share_Capital
                     End If
 
 
-                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("C" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False Then
+                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("C" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False OrElse (CheckNull(CType(AxOWC11.ActiveSheet("C" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim.Length > 0 AndAlso Not IsNumeric(CheckNull(CType(AxOWC11.ActiveSheet("C" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim)) Then
                         Me.Cursor = Cursors.Default
                         Me.tab.SelectedTab = Me.tbinc
                         Me.AxOWC11.Focus()
@@ -145,7 +145,7 @@ Partial Public Class Frm_Share_Capital
 
                     End If
 
-                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("G" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False Then
+                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("G" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False OrElse (CheckNull(CType(AxOWC11.ActiveSheet("G" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim.Length > 0 AndAlso Not IsNumeric(CheckNull(CType(AxOWC11.ActiveSheet("G" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim)) Then
                         Me.Cursor = Cursors.Default
                         Me.tab.SelectedTab = Me.tbinc
                         Me.AxOWC11.Focus()
@@ -154,7 +154,7 @@ Partial Public Class Frm_Share_Capital
                         Exit Function
                     End If
 
-                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("D" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False Then
+                    If CheckSpecialChar(CType(AxOWC11.ActiveSheet("D" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()) = False OrElse (CheckNull(CType(AxOWC11.ActiveSheet("D" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim.Length > 0 AndAlso Not IsNumeric(CheckNull(CType(AxOWC11.ActiveSheet("D" & (i)), Microsoft.Office.Interop.Owc11.Range).Value()).Trim)) Then
                         Me.Cursor = Cursors.Default
                         Me.tab.SelectedTab = Me.tbinc
                         Me.AxOWC11.Focus()
@@ -166,7 +166,9 @@ Partial Public Class Frm_Share_Capital
 
 
                 Catch ex As Exception
-
+                    Me.Cursor = Cursors.Default
+                    MessageBox.Show(ex.Message & " (Row NO. " & i & ")", VarsV.MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
                 End Try
             End If
 
@@ -310,7 +312,7 @@ Partial Public Class Frm_Share_Capital
         MyToolTip.ToolTipIcon = _TipIcon
         MyToolTip.UseAnimation = True
         MyToolTip.UseFading = True
-        MyToolTip.Show(_Message, _Control, Control.MousePosition.X + addXaXIS, Control.MousePosition.Y - addyaXIS, 3000)
+        MyToolTip.Show(_Message, _Control, _Control.PointToClient(Control.MousePosition).X + addXaXIS, _Control.PointToClient(Control.MousePosition).Y - addyaXIS, 3000)
     End Sub
 
     ''' <summary>
