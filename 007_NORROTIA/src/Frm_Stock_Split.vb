@@ -32,11 +32,17 @@ Public Class Frm_Stock_Split
     End Sub
     Private Sub btn_save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_save.Click
         ' Val gives 0 when the text has no leading number, so a blank box saves as 0.
-        Nosharbefrosplit = Val(Txt_FaceValue1.Text)
-        NoShareaftersplit = Val(txt_Eqt_Auth1.Text)
-        facevaluebdeforsplit = Val(Txt_FaceValue2.Text)
-        facevalueaftersplit = Val(txt_Eqt_Auth2.Text)
+        Nosharbefrosplit = ParseBox(Txt_FaceValue1.Text)
+        NoShareaftersplit = ParseBox(txt_Eqt_Auth1.Text)
+        facevaluebdeforsplit = ParseBox(Txt_FaceValue2.Text)
+        facevalueaftersplit = ParseBox(txt_Eqt_Auth2.Text)
         IsDatachange = True
         Me.Close()
     End Sub
+    ' Reads a box in the current culture, the same culture SendOption wrote it in.
+    Private Function ParseBox(ByVal s As String) As Double
+        Dim d As Double
+        If Double.TryParse(s, d) Then Return d
+        Return Val(s)
+    End Function
 End Class
