@@ -50,6 +50,7 @@ Partial Public Class Frm_Transdetails
                 If Not ltempdata.Tables(Mykeys.xbrl_tag) Is Nothing Then
                     If ltempdata.Tables(Mykeys.xbrl_tag).Rows.Count > 0 Then
                         Dim ltdr As DataRow
+                        Dim ltagsadded As Boolean = False
                         ' Each filter is a string built by concatenation, so with ptid 5 and crno
                         ' 12 it becomes Mykeys.ptid followed by "512"; the numbers are joined with
                         ' no separator of their own.
@@ -79,13 +80,14 @@ Partial Public Class Frm_Transdetails
 
                                             End If
                                         Next
-                                        ' Because this block sits inside the outer loop, the tag
-                                        ' rows for ptid are appended once for each matching outer
-                                        ' tag row.
+                                        ' Although this block sits inside the outer loop, the tag
+                                        ' rows for ptid are appended only once, by the first
+                                        ' matching outer tag row that reaches it.
                                         If Not ltempdata Is Nothing Then
                                             If Not ltempdata.Tables(Mykeys.xbrl_tag) Is Nothing Then
                                                 Dim ltrwsr() As DataRow = ltempdata.Tables(Mykeys.xbrl_tag).Select(Mykeys.min_tid & ptid)
-                                                If ltrwsr.Length > 0 Then
+                                                If ltrwsr.Length > 0 AndAlso Not ltagsadded Then
+                                                    ltagsadded = True
                                                     Dim ltmdr As DataRow
                                                     For Each ltmdr In ltrwsr
                                                         cb_dispval.Items.Add(Mykeys.nb.vxv(ltmdr(Mykeys.lineitem1), Mykeys.str1))
