@@ -27,6 +27,10 @@ Partial Public Class Frm_Transdetails
     ''' the key in its row filter.
     ''' </summary>
     Dim Tansferid As Integer
+    ''' <summary>
+    ''' Tansferid whose row FillGridDetails has already loaded into the form.
+    ''' </summary>
+    Private filledTansferid As Integer?
     Dim memid As Integer
     Dim allotmentId As Decimal
     ''' <summary>
@@ -186,8 +190,8 @@ Partial Public Class Frm_Transdetails
 #Region "Serching allotment data to Share Transfer"
     ''' <summary>
     ''' Runs on every text change of txtshareHeldbyFrm. It fills the form from the first allotment
-    ''' row whose filter matches Tansferid. Assigning a different value to txtshareHeldbyFrm.Text
-    ''' below raises the event again and reruns this method before the remaining fields are set.
+    ''' row whose filter matches Tansferid. Once a row for the current Tansferid is loaded, later
+    ''' text changes, including the assignment below, leave the form as it is.
     ''' </summary>
     Private Sub FillGridDetails() Handles txtshareHeldbyFrm.TextChanged
         If dt IsNot Nothing Then
@@ -196,6 +200,8 @@ Partial Public Class Frm_Transdetails
                 ' row at position BaseCls.GlobalValue is read, once at least one row matches.
                 Dim transBooclose() As DataRow = dt.Tables(ConstSET.TblAllot).Select(ConstSET.IncId & Tansferid)
                 If transBooclose.Length > 0 Then
+                    If filledTansferid.HasValue AndAlso filledTansferid.Value = Tansferid Then Exit Sub
+                    filledTansferid = Tansferid
                     ' Null columns fall back to ConstSET.NullDefault before conversion, so a
                     ' partly filled row still loads.
                     cmbDistnoTrans.Text = getAllotid(CInt(NullToValue(transBooclose(BaseCls.GlobalValue).Item(ConstSET.Allotid), ConstSET.NullDefault)))
@@ -268,12 +274,14 @@ Partial Public Class Frm_Transdetails
         Return modename
     End Function
     ''' <summary>
-    ''' Reverses getmode for ModeName3 and ModeName2 only; any other name gives an empty string. For
+    ''' Reverses getmode for ModeName1, ModeName2 and ModeName3; any other name gives an empty string. For
     ''' example, getmode(ModeCode2) gives ModeName2, which getcode turns back into ModeCode2.
     ''' </summary>
     Private Function getcode(ByVal modename As String) As String
         Dim code As String = ""
         Select Case modename
+            Case ConstSET.ModeName1
+                code = ConstSET.ModeCode1
             Case ConstSET.ModeName3
                 code = ConstSET.ModeCode3
             Case ConstSET.ModeName2
