@@ -87,6 +87,7 @@ Partial Public Class Frm_Transdetails
         Dim _histframe As New princhg
         _histframe.sendoption(A.k.sj(761080), msharerefno, A.j.re(533768), A.j.re(533772), A.j.re(533776), "", "", "", "", "", "", "", "")
         _histframe.ShowDialog()
+        _histframe.Dispose()
         _histframe = Nothing
     End Sub
 #End Region
