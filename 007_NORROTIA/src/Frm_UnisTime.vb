@@ -9,7 +9,7 @@ Public Class Frm_UnisTime
     Dim excep As BrasatiaException.BrasatiaException
     Private Sub Btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_ok.Click
         If (Me.txt_time.Text <> "") Then
-            If (Me.txt_time.Text > 1000) Then
+            If (Val(Me.txt_time.Text.Trim) > 1000) Then
                 excep = BrasatiaException.BrasatiaException.getNewObject
                 If (token_bll.insertUnistime(Val(Me.txt_time.Text.Trim), excep) = 0) Then
                     System.Windows.Forms.MessageBox.Show("Time updated Sucessfully.", "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -39,7 +39,7 @@ Public Class Frm_UnisTime
                 End Select
             End If
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message, "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
