@@ -57,6 +57,7 @@ Public Class frm_wait
             Dim myPath As System.Drawing.Drawing2D.GraphicsPath = New System.Drawing.Drawing2D.GraphicsPath
             myPath.AddEllipse(0, 0, Me.Width, Me.Height)
             Me.Region = New System.Drawing.Region(myPath)
+            myPath.Dispose()
         End If
 
     End Sub
