@@ -171,7 +171,8 @@ Partial Public Class Frm_Word
             Application.DoEvents()
 
         Catch ex As Exception
-
+            If dlg_Wait IsNot Nothing Then dlg_Wait.Close()
+            MessageBox.Show(ex.Message, DBa.MsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -317,24 +318,23 @@ Partial Public Class Frm_Word
 
             Call DatabaseOp(tgv_Taxonomy.CurrentNode, htm, myDocId & "_" & myBookmark.Name)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, DBa.MsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
     ''' Selects every bookmark whose name, prefixed with the document id and lowercased, equals the
-    ''' row's lowercased column 0; each Select replaces the previous one, so only the last match
+    ''' same prefix on "IBL" and the row's column 0, lowercased; each Select replaces the previous one, so only the last match
     ''' remains selected.
     ''' </summary>
     Private Sub Proc_TakeText(ByVal myrow As AdvancedDataGridView.TreeGridNode)
 
         Try
             Dim str As New ArrayList
-            ' Bookmarks below index 50 are never compared, and when the document has fewer than 50
-            ' the loop does not run and the user's selection is left as it is.
-            For i As Integer = 50 To WinWordControlDesign1.document.Bookmarks.Count
+            ' Every bookmark is compared; when none matches, the user's selection is left as it is.
+            For i As Integer = 1 To WinWordControlDesign1.document.Bookmarks.Count
                 ' Document 12 with a bookmark named IBLNote gives "12_iblnote", which matches a
-                ' column 0 value of "12_IBLNote".
-                If (myDocId & "_" & ClearTagHtml(WinWordControlDesign1.document.Bookmarks.Item(i).Name).Trim.ToLower) = ClearTagHtml(myrow.Cells(0).Value).ToString.ToLower Then
+                ' column 0 value of "Note".
+                If (myDocId & "_" & ClearTagHtml(WinWordControlDesign1.document.Bookmarks.Item(i).Name).Trim.ToLower) = (myDocId & "_IBL" & ClearTagHtml(myrow.Cells(0).Value).ToString.Trim).ToLower Then
 
                     str.Add(WinWordControlDesign1.document.Bookmarks.Item(i))
 
@@ -357,7 +357,11 @@ Partial Public Class Frm_Word
     Private Sub Frm_Word_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
 
-            WinWordControlDesign1.document.Close()
+            Try
+                WinWordControlDesign1.document.Close()
+            Catch exClose As Exception
+
+            End Try
             WinWordControlDesign1.CloseControl()
             Dispose(True)
         Catch ex As Exception
@@ -405,7 +409,7 @@ Partial Public Class Frm_Word
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, DBa.MsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
