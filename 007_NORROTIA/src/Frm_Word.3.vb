@@ -56,12 +56,12 @@ Partial Public Class Frm_Word
         Try
             DocumentContainer1.document.SaveAs(_wordFilePath)
             Dim xFile As String = System.Windows.Forms.Application.StartupPath & GC.ChrExternalToolTempFolder & _wordFilePath.Substring(_wordFilePath.LastIndexOf("\"))
-            ' A failed copy only shows a message; execution continues to the read step with
-            ' whatever exists at xFile.
+            ' A failed copy shows a message and ends the save before the read step.
             Try
                 File.Copy(_wordFilePath, xFile, True)
             Catch ex As Exception
                 Dim tb As DialogResult = MessageBox.Show("Error : " & ex.Message)
+                Return
             End Try
 
             Dim yTempByte As Byte() = fxFileToByte(New System.IO.FileInfo(xFile))
@@ -149,7 +149,7 @@ Partial Public Class Frm_Word
     ''' Runs on the Update-from-Word button and walks bookmarks from index 25 onward. For each
     ''' bookmark whose name contains the connector and maps to a taxonomy row, it copies the
     ''' bookmark text into the tree node named by column 21 of that row. It then records that text
-    ''' through UpdateDataFromWord. Any exception ends the whole loop silently, so later bookmarks
+    ''' through UpdateDataFromWord. Any exception ends the whole loop and shows its message, so later bookmarks
     ''' are left unprocessed.
     ''' </summary>
     Private Sub UpdateDataFromTagging(ByVal e As Object, ByVal e1 As System.EventArgs) Handles btnUpdateFromWord.Click
@@ -206,6 +206,7 @@ Partial Public Class Frm_Word
 
             Next
         Catch ex As Exception
+            MessageBox.Show("Error : " & ex.Message)
         End Try
     End Sub
 
@@ -492,7 +493,10 @@ Partial Public Class Frm_Word
                 End If
 
             Catch ex As Exception
-
+                If _waitForm IsNot Nothing AndAlso Not _waitForm.IsDisposed Then
+                    _waitForm.Close()
+                End If
+                MessageBox.Show("Error : " & ex.Message)
             End Try
 
             _Doc = Nothing
