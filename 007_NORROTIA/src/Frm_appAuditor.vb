@@ -547,6 +547,7 @@ Public Class Frm_appAuditor
                             tbx.Focus()
                             Exit Sub
                         End If
+                        AddInBookmark(tbx.Tag.ToString, tbx.Text)
                     End If
 
                 Case cntrl.GetType Is GetType(WebControl.WebCombo)
@@ -578,7 +579,6 @@ Public Class Frm_appAuditor
                                             cmbstrval = StrConv(cmbstrval, VbStrConv.ProperCase)
                                     End Select
                                 End If
-                                cmbstrval = cmb.Text
                                 AddInBookmark(cmb.Tag, cmbstrval)
                             End If
                             ' A designation adds three derived values: fnument1 from ItemData,
@@ -588,7 +588,7 @@ Public Class Frm_appAuditor
 
                                 If ConvertToString(cmb.SelectedIndex).Trim.Length > 0 Then
                                     AddInBookmark("fnument1", cmb.ItemData(cmb.SelectedIndex))
-                                    AddInBookmark("fneq1", ShowDesignation(cmb.ItemData1(cmb.SelectedIndex)))
+                                    AddInBookmark("fneq1", ShowDesignation(cmb.ItemData(cmb.SelectedIndex)))
 
                                     ' _dtsDirectorList is a field, so when this query does not
                                     ' run, the previous call's result is used for eq1.
@@ -841,7 +841,7 @@ Public Class Frm_appAuditor
                     Dim tempprocess As Process = Process.Start(savefiledlg.FileName)
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, WarningGeneral, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
             End If
         Else
@@ -888,6 +888,7 @@ Public Class Frm_appAuditor
                                 End If
 
                             End If
+                            SignPdf.Dispose()
                         Catch ex As Exception
 
                         End Try
