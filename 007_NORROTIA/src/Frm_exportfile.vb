@@ -41,6 +41,7 @@ Public Class Frm_exportfile
         Me.Close()
     End Sub
     Public Sub btn_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Export.Click
+        Dim keyStore As X509Store = Nothing
         Try
             If txt_password.Text = "" Or txt_path.Text = "" Then
                 Dim resul As DialogResult = MessageBox.Show("Please enter require field.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -53,7 +54,7 @@ Public Class Frm_exportfile
                 Exit Sub
 
             End If
-            Dim keyStore As New X509Store(StoreName.My, StoreLocation.CurrentUser)
+            keyStore = New X509Store(StoreName.My, StoreLocation.CurrentUser)
             keyStore.Open(OpenFlags.ReadOnly)
             Dim newCert As New X509Certificate2
             Dim newarr() As DataRow
@@ -75,7 +76,7 @@ Public Class Frm_exportfile
             System.IO.File.WriteAllBytes(FileName, arr)
             ' Importing needs the file written above and the stored password, decrypted from the
             ' pwd column.
-            newCert.Import(FileName, EncriptDecript.Decrypt(newarr(0).Item("pwd")), X509KeyStorageFlags.DefaultKeySet)
+            newCert.Import(FileName, EncriptDecript.Decrypt(newarr(0).Item("pwd")), X509KeyStorageFlags.DefaultKeySet Or X509KeyStorageFlags.Exportable)
             ' Re-exports the certificate as PFX protected by the user's new password, then
             ' overwrites the chosen target path.
             Dim bytArr() As Byte = newCert.Export(X509ContentType.Pfx, txt_password.Text)
@@ -93,6 +94,8 @@ Public Class Frm_exportfile
 
         Catch ex As Exception
             Dim resul As DialogResult = MessageBox.Show(ex.Message.ToString, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If keyStore IsNot Nothing Then keyStore.Close()
         End Try
 
     End Sub
