@@ -47,17 +47,17 @@ Partial Public Class Frm_genrateMGT7
 
         ' Data rows begin at 14, matching the delete check that rejects rows up to 13.
         For nRowNo As Integer = 14 To nLastRow
-            If CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim.Length > 12 Then
+            If Convert.ToString(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim.Length > 12 Then
                 If CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim.Length = 21 Then
                     ' Only a trimmed length of exactly 21 passes the nested checks, so shorter or
                     ' longer values are never looked up.
                     If isValidCin(CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim) Then
                         Dim objPrefill As New CompanyPrefill
-                        Dim comDetails As Cls_ComPrefil = objPrefill.GetComDetails(CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).ToUpper)
+                        Dim comDetails As Cls_ComPrefil = objPrefill.GetComDetails(CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim.ToUpper)
                         ' The name is written only when the returned record's CIN equals the
                         ' cell's upper-cased value. If the lookup returns a different record,
                         ' column A keeps its old content.
-                        If CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).ToUpper = comDetails.CIN Then
+                        If CStr(AxOWC11_SharePhy.ActiveSheet.Range("B" & nRowNo).Value).Trim.ToUpper = comDetails.CIN Then
                             AxOWC11_SharePhy.ActiveSheet.Range("A" & nRowNo).Value = comDetails.Company_Name.ToString()
                         End If
                     End If
@@ -158,7 +158,7 @@ Partial Public Class Frm_genrateMGT7
             If IsNumeric(e.KeyChar.ToString) Or e.KeyChar = Chr(Keys.Back) Or e.KeyChar = "." Or e.KeyChar = "," Then
                 e.Handled = False
             Else
-                e.Handled = False
+                e.Handled = True
                 Return
             End If
         End If
@@ -175,9 +175,9 @@ Partial Public Class Frm_genrateMGT7
 
         Dim aRange = AxOWC11_SharePhy.Application.Selection
         Dim nFirstRow As Integer
-        ' The rows handled are nrows rows starting at the active cell's row. For example, active
+        ' The rows handled are nrows rows starting at the selection's first row. For example, first
         ' row 15 with 3 rows selected covers rows 15 to 17.
-        nFirstRow = AxOWC11_SharePhy.ActiveCell.Row
+        nFirstRow = AxOWC11_SharePhy.Selection.Row
         Dim nrows As Integer = AxOWC11_SharePhy.Selection.Rows.Count
 
         ' Selections starting at row 13 or above are refused, which keeps the rows above the data
@@ -214,13 +214,17 @@ Partial Public Class Frm_genrateMGT7
             objException = BrasatiaException.BrasatiaException.getNewObject
 
             ' If DeleteMembersub returns False, no rows are removed and no message is shown.
-            If objGeneralInfo.DeleteMembersub(aaid, AxHsegment.Text, objException) Then
-                DeleteRows()
-                waitForm.Close()
-                Application.DoEvents()
-                Dim msgResult = MessageBox.Show("Record deleted successfully.", SR.Messages.MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Try
+                If objGeneralInfo.DeleteMembersub(aaid, AxHsegment.Text, objException) Then
+                    DeleteRows()
+                    waitForm.Close()
+                    Application.DoEvents()
+                    Dim msgResult = MessageBox.Show("Record deleted successfully.", SR.Messages.MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-            End If
+                End If
+            Finally
+                waitForm.Dispose()
+            End Try
         Else
             If selectedRows.Count > 0 Then
                 DeleteRows()
@@ -272,7 +276,7 @@ Partial Public Class Frm_genrateMGT7
 
         ' Any column-1 cell below row 12 with non-blank text in column A also opens a modal MGTEx
         ' dialog. On rows 16, 32, 36 and 62, the balloon and the dialog can therefore both appear.
-        If CStr(AxOWC11_SharePhy.ActiveSheet.Range("A" & AxOWC11_SharePhy.ActiveCell.Row).Value).Trim.Length > 0 Then
+        If Convert.ToString(AxOWC11_SharePhy.ActiveSheet.Range("A" & AxOWC11_SharePhy.ActiveCell.Row).Value).Trim.Length > 0 Then
             If AxOWC11_SharePhy.ActiveCell.Row > 12 And AxOWC11_SharePhy.ActiveCell.Column = 1 Then
                 Dim frm_Balloon As New MGTEx
                 frm_Balloon.SendOption("Z2AG")
@@ -327,6 +331,8 @@ Partial Public Class Frm_genrateMGT7
             waitForm.Dispose()
 
         Catch ex As Exception
+            If waitForm IsNot Nothing Then waitForm.Dispose()
+            MessageBox.Show(ex.Message, SR.Messages.MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
