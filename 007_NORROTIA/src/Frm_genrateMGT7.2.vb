@@ -208,11 +208,11 @@ Partial Public Class Frm_genrateMGT7
                             ' column.
                             __n7991e5727f4e5f4d6d8e679e.ActiveSheet.Range(A.k.sj(410849) & iRow).Value = A.ea.vxv(dRow(A.k.sj(914)), A.k.sj(244065))
                             __n7991e5727f4e5f4d6d8e679e.ActiveSheet.Range(A.k.sj(410843) & iRow).Value = A.ea.vxv(dRow(A.k.sj(422110)), A.k.sj(244065))
-                            ' Any error on a row is swallowed, so that row's cells stay blank or
-                            ' partly filled and loading goes on.
+                            ' Any error on a row is written to the trace output, that row's cells
+                            ' stay blank or partly filled and loading goes on.
                             __n7991e5727f4e5f4d6d8e679e.ActiveSheet.Range(A.k.sj(410990) & iRow).Value = A.k.sj(422125)
                         Catch ex As Exception
-
+                            System.Diagnostics.Trace.WriteLine(ex.ToString())
                         End Try
                         ' iRow advances even after a failed row, so each table row keeps its
                         ' position; three table rows land on iRow, iRow plus one step and iRow
