@@ -292,10 +292,11 @@ Partial Public Class Frm_genrateMGT7
 
     ''' <summary>
     ''' Saves the ItemData of the selected entry as Data. If reading it throws, for example because
-    ''' no entry is selected, the exception is swallowed and Data is not reassigned by this call.
+    ''' no entry is selected, the exception is swallowed and Data stays empty for this call.
     ''' </summary>
     Private Sub SaveGeneralInfocombo(ByVal elname As Label, ByVal cmb As WebControl.WebCombo)
         objGetMGT7.Data_GeneralInfo.ID = ConvertToInteger(cmb.Tag)
+        objGetMGT7.Data_GeneralInfo.Data = String.Empty
         Try
             objGetMGT7.Data_GeneralInfo.Data = CStr(cmb.ItemData(cmb.SelectedIndex))
         Catch ex As Exception
@@ -308,13 +309,15 @@ Partial Public Class Frm_genrateMGT7
         objGetMGT7.AddGeneralInfo()
     End Sub
     ''' <summary>
-    ''' An unchecked picker does not assign Data, so Data_GeneralInfo.Data is not set by this call.
+    ''' An unchecked picker stores "-", the empty-date marker that the Manage date helpers read.
     ''' A checked picker stores UtilHelper.DateToNumber of its value.
     ''' </summary>
     Private Sub SaveGeneralInfoDateTimePiker(ByVal elname As Label, ByVal dtp As DateTimePicker)
         objGetMGT7.Data_GeneralInfo.ID = CInt(dtp.Tag)
         If dtp.Checked = True Then
             objGetMGT7.Data_GeneralInfo.Data = CStr(UtilHelper.DateToNumber(dtp.Value))
+        Else
+            objGetMGT7.Data_GeneralInfo.Data = "-"
         End If
         objGetMGT7.Data_GeneralInfo.Fyear = pdfTemp2
         objGetMGT7.Data_GeneralInfo.Elementname = CStr(elname.Tag)
@@ -367,8 +370,9 @@ Partial Public Class Frm_genrateMGT7
     End Sub
 
     ''' <summary>
-    ''' The position is the current mouse position plus addXaXIS and minus addyaXIS, and the balloon
-    ''' shows for 5000 ms. For example, with the mouse at (400, 300) and offsets 160 and 10, it is
+    ''' The position is the current mouse position relative to _Control, plus addXaXIS and minus
+    ''' addyaXIS, and the balloon shows for 5000 ms. For example, with the mouse at (400, 300)
+    ''' within the control and offsets 160 and 10, it is
     ''' shown at (560, 290).
     ''' </summary>
     Public Sub PopupBalloon(ByVal _Message As String, ByVal _Control As Control, Optional ByVal _TipIcon As ToolTipIcon = ToolTipIcon.Info, Optional ByVal _TipTitle As String = "Input Validation Error..!!", Optional ByVal addXaXIS As Integer = 0, Optional ByVal addyaXIS As Integer = 0)
@@ -377,7 +381,8 @@ Partial Public Class Frm_genrateMGT7
         ddTTP.ToolTipIcon = _TipIcon
         ddTTP.UseAnimation = True
         ddTTP.UseFading = True
-        ddTTP.Show(_Message, _Control, Control.MousePosition.X + addXaXIS, Control.MousePosition.Y - addyaXIS, 5000)
+        Dim ptClient As Point = _Control.PointToClient(Control.MousePosition)
+        ddTTP.Show(_Message, _Control, ptClient.X + addXaXIS, ptClient.Y - addyaXIS, 5000)
     End Sub
 
     ''' <summary>
