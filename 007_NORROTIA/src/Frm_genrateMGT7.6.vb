@@ -213,6 +213,7 @@ Partial Public Class Frm_genrateMGT7
             MyGeneralInfo_BLL.data_Tbl_detailsStock.Code = A.ea.vxv(Me.DataGridView3.Rows(i).Cells(A.j.re(162836)).Value, A.k.sj(244065))
 
             MyGeneralInfo_BLL.data_Tbl_detailsStock.Id = A.ea.vxv(Me.DataGridView3.Rows(i).Cells(A.j.re(162840)).Value, A.k.sj(220912))
+            MyGeneralInfo_BLL.data_Tbl_detailsStock.DeleteRow = Nothing
             MyGeneralInfo_BLL.AddStock()
         Next i
 
@@ -253,6 +254,7 @@ Partial Public Class Frm_genrateMGT7
             ' numeric date check; the other cells use the text-style argument.
             MyGeneralInfo_BLL.data_Tbl_princpalBuss.TotalTurnover = A.ea.vxv(Me.DataGridView4.Rows(i).Cells(A.j.re(162868)).Value, A.k.sj(244543))
             MyGeneralInfo_BLL.data_Tbl_princpalBuss.Id = A.ea.vxv(Me.DataGridView4.Rows(i).Cells(A.j.re(162872)).Value, A.k.sj(220912))
+            MyGeneralInfo_BLL.data_Tbl_princpalBuss.DeleteRow = Nothing
             MyGeneralInfo_BLL.AddBusiness()
         Next i
 
