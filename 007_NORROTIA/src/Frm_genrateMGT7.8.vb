@@ -58,13 +58,15 @@ Partial Public Class Frm_genrateMGT7
             auditor.data_MemberMeeting.FlagC1 = CStr(CheckNull(W_sheet.ActiveSheet.Range("B" & i).Value, ""))
 
             ' The date is converted only when the cell holds non-blank text; otherwise
-            ' DateMemberMeeting is not assigned and keeps the value left by the previous row.
+            ' DateMemberMeeting is cleared to 0 so no earlier row's date is carried over.
             If CheckNull(W_sheet.ActiveSheet.Range("C" & i).Value, "").Trim.Length > 0 Then
 
                 ' The cell is parsed with CDate, turned into a number by UtilHelper.DateToNumber
                 ' and stored as Int64.
                 auditor.data_MemberMeeting.DateMemberMeeting = Convert.ToInt64(UtilHelper.DateToNumber(CDate(CheckNull(W_sheet.ActiveSheet.Range("C" & i).Value, ""))))
 
+            Else
+                auditor.data_MemberMeeting.DateMemberMeeting = 0
             End If
 
             auditor.data_MemberMeeting.TotNumEntiled = CLng(CheckNull(W_sheet.ActiveSheet.Range("D" & i).Value, ""))
@@ -94,6 +96,8 @@ Partial Public Class Frm_genrateMGT7
             auditor.data_Tbl_Penality.AuthName = CStr(CheckNull(w1_sheet.ActiveSheet.Range("C" & i).Value, ""))
             If CheckNull(w1_sheet.ActiveSheet.Range("D" & i).Value, "").Trim.Length > 0 Then
                 auditor.data_Tbl_Penality.Dateorder = Convert.ToInt64(UtilHelper.DateToNumber(CDate(CheckNull(w1_sheet.ActiveSheet.Range("D" & i).Value, ""))))
+            Else
+                auditor.data_Tbl_Penality.Dateorder = 0
             End If
             auditor.data_Tbl_Penality.NameofAct = CStr(CheckNull(w1_sheet.ActiveSheet.Range("E" & i).Value, ""))
             auditor.data_Tbl_Penality.DetailPanlity = CStr(CheckNull(w1_sheet.ActiveSheet.Range("F" & i).Value, ""))
@@ -116,9 +120,11 @@ Partial Public Class Frm_genrateMGT7
 
             auditor.data_Tbl_CommpoundingOff.NameDir = CStr(CheckNull(w2_sheet.ActiveSheet.Range("B" & i).Value, ""))
             auditor.data_Tbl_CommpoundingOff.NameofcountAuth = CStr(CheckNull(w2_sheet.ActiveSheet.Range("C" & i).Value, ""))
-            ' A blank order date leaves OrderDate as set by the previous row.
+            ' A blank order date clears OrderDate to 0.
             If CheckNull(w2_sheet.ActiveSheet.Range("D" & i).Value, "").Trim.Length > 0 Then
                 auditor.data_Tbl_CommpoundingOff.OrderDate = Convert.ToInt64(UtilHelper.DateToNumber(CDate(CheckNull(w2_sheet.ActiveSheet.Range("D" & i).Value, ""))))
+            Else
+                auditor.data_Tbl_CommpoundingOff.OrderDate = 0
             End If
             auditor.data_Tbl_CommpoundingOff.NameAct = CStr(CheckNull(w2_sheet.ActiveSheet.Range("E" & i).Value, ""))
             auditor.data_Tbl_CommpoundingOff.Particularoffice = CStr(CheckNull(w2_sheet.ActiveSheet.Range("F" & i).Value, ""))
