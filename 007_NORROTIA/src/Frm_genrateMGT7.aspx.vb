@@ -69,14 +69,15 @@ Partial Public Class Frm_genrateMGT7
         sprSheetThree.ActiveSheet("").Select()
         Dim intBaseIndex As Integer = 0
         ' Each detail-grid row must have column 3 between 0 and 100 inclusive (for example, 120 or
-        ' -5 is reported). A failure here only switches tab, shows a message and focuses the grid.
-        ' The loop goes on and the return value is not affected.
+        ' -5 is reported). A failure here switches tab, shows a message, focuses the grid and
+        ' ends validation with False.
         For intForDirectoryGrid = intBaseIndex To dgvDirectorDetails.Rows.Count - 1 Step 1
-            If NullToValue(dgvDirectorDetails.Rows(intForDirectoryGrid).Cells(3).Value, "") > 100 OrElse NullToValue(dgvDirectorDetails.Rows(intForDirectoryGrid).Cells(3).Value, "") < 0 Then
+            If NullToValue(dgvDirectorDetails.Rows(intForDirectoryGrid).Cells(3).Value, 0) > 100 OrElse NullToValue(dgvDirectorDetails.Rows(intForDirectoryGrid).Cells(3).Value, 0) < 0 Then
                 tabMain.SelectedTab = tpDirectors
                 Dim lifinalresult As System.Windows.Forms.DialogResult
                 lifinalresult = MessageBox.Show("", MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 dgvDirectorDetails.Focus()
+                GoTo ProcessComleted
             End If
         Next
 
