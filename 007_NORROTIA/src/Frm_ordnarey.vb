@@ -76,7 +76,8 @@ Public Class Frm_ordnarey
                     If (lvw.Text = lstfilenames(i)) Then
                         strfilename = Application.StartupPath & "\TEMPLATES\" & lvw.Text & ".docx"
                         If (System.IO.File.Exists(strfilename)) Then
-                            Dim pro As System.Diagnostics.Process = System.Diagnostics.Process.Start(strfilename)
+                            Using pro As System.Diagnostics.Process = System.Diagnostics.Process.Start(strfilename)
+                            End Using
                         End If
                     End If
                 Next
@@ -101,7 +102,8 @@ Public Class Frm_ordnarey
                         If (lvw.Text = lstfilenames(i)) Then
                             strfilename = Application.StartupPath & "\TEMPLATES\" & lvw.Text & ".docx"
                             If (System.IO.File.Exists(strfilename)) Then
-                                Dim pro As System.Diagnostics.Process = System.Diagnostics.Process.Start(strfilename)
+                                Using pro As System.Diagnostics.Process = System.Diagnostics.Process.Start(strfilename)
+                                End Using
                             End If
                         End If
                     Next
