@@ -99,6 +99,7 @@ Public Class Frm_split
             IsOpenTransaction = False
         End If
 
+        Dim AllotmentNoStart As Integer = AllotmentNONEW
         For jcount As Integer = 0 To Me.grd_shareSplit.Rows.Count - 1
             AllotmentNONEW = AllotmentNONEW + 1
 
@@ -142,6 +143,8 @@ Public Class Frm_split
             Issaved = True
             Me.Close()
             MessageBox.Show("Data Saved Successfully")
+        Else
+            AllotmentNONEW = AllotmentNoStart
         End If
     End Sub
 
@@ -154,6 +157,7 @@ Public Class Frm_split
             Me.grd_shareSplit.Rows.Clear()
 
             Dim StartingNo As Integer = 0
+            If Not IsNumeric(Me.txt_Sharete.Text()) Then Exit Sub
             NoOfSplit = CInt(Me.txt_Sharete.Text())
             '' Below code is to divide the no of share after from the selected no of share 
 
@@ -182,7 +186,7 @@ Public Class Frm_split
                     Me.grd_shareSplit.Rows(i).Cells(1).Value = dtp_trnsDate.Value.ToString("dd-MMM-yyyy")
                 End If
 
-                If StartingNo > 0 Then
+                If AssiStartingNo > 0 Then
                     Me.grd_shareSplit.Rows(i).Cells(4).Value = StartingNo + 1
                 End If
                 ' Advances even when the seed is zero, so no row gets a certificate number in that
