@@ -109,7 +109,7 @@ Public Class Frm_worddoc
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, W2Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -126,7 +126,8 @@ Public Class Frm_worddoc
             End If
 
         Catch ex As Exception
-
+            ReleaseCursorLayout()
+            MessageBox.Show(ex.Message, W2Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub SelectFiles()
@@ -212,7 +213,7 @@ Public Class Frm_worddoc
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, W2Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
