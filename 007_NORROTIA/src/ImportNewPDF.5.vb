@@ -254,9 +254,9 @@ Partial Public Class ImportNewPdf
     ''' <remarks></remarks>
     Private Function GetSectorText(ByVal vcode As Integer) As String
         Dim vrlt As String
-        ' Only codes 0 to 26 are looked up: 5 gives "Social activities", while -1 or 27 return
+        ' Only codes 0 to 28 are looked up: 5 gives "Social activities", while -1 or 29 return
         ' Nothing because vrlt is never assigned. LoadSectorTable must have run first.
-        If (vcode < 0) = False And (vcode > 26) = False Then
+        If (vcode < 0) = False And (vcode > 28) = False Then
             vrlt = aakz(vcode)
         End If
         Return vrlt
