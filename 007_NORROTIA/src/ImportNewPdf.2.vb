@@ -110,10 +110,10 @@ Partial Public Class ImportNewPdf
                         bllFinancialTag.AddfinTag()
                     Next
                     bllFinancialTag.Data_finTag.ID = 0
-                    ' The previous-year sum uses its own keys, two of them here against three for
-                    ' the current year. Each year's total is therefore set only by the keys listed
+                    ' The previous-year sum uses its own keys, three of them here as for the
+                    ' current year. Each year's total is therefore set only by the keys listed
                     ' in its own statement.
-                    bllFinancialTag.Data_finTag.Amount = Val(GetFieldValue("2131404")) + Val(GetFieldValue("2131427"))
+                    bllFinancialTag.Data_finTag.Amount = Val(GetFieldValue("2131404")) + Val(GetFieldValue("2131427")) + Val(GetFieldValue("2131432"))
                     ' The colon lets two assignments share one line. Both must still come before
                     ' AddfinTag, or the record would carry the year and name of the previous tag.
                     bllFinancialTag.Data_finTag.FYear = FinancialYrPrv : bllFinancialTag.Data_finTag.ElementName = "TotalEquity"
@@ -140,8 +140,8 @@ Partial Public Class ImportNewPdf
                     bllFinancialTag.Data_finTag.ElementName = "TotalEquityLiabilities"
                     bllFinancialTag.AddfinTag()
 
-                    ' The previous-year total repeats the two previous-year TotalEquity keys and
-                    ' adds three further keys.
+                    ' The previous-year total repeats the three previous-year TotalEquity keys and
+                    ' adds two further keys.
                     lsTagRecordId = GetTagDataRecordId("TotalEquityLiabilities", FinancialYrPrv, FinancialYrPrvFlg)
                     For j As Integer = 0 To lsTagRecordId.Count - 1
                         bllFinancialTag.Data_finTag.ID = lsTagRecordId.Item(j)
