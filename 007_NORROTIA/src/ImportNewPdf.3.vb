@@ -111,7 +111,7 @@ Partial Public Class ImportNewPdf
         If dt_FinanaclPresentData_RDLC IsNot Nothing Then
             If dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod) IsNot Nothing Then
                 If dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows.Count > 0 Then
-                    If CheckForEqual(dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows(0).Item(StrTablePeriodFieldType), Ktag_Current, CaseSensitive) Or CheckForEqual(dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows(1).Item(StrTablePeriodFieldType), Ktag_Previous, CaseSensitive) Then
+                    If CheckForEqual(dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows(0).Item(StrTablePeriodFieldType), Ktag_Current, CaseSensitive) OrElse (dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows.Count > 1 AndAlso CheckForEqual(dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows(1).Item(StrTablePeriodFieldType), Ktag_Previous, CaseSensitive)) Then
                         PeriodType = Twice
                     ElseIf CheckForEqual(dt_FinanaclPresentData_RDLC.Tables(StrTablePeriod).Rows(0).Item(StrTablePeriodFieldType), Ktag_All, CaseSensitive) Then
                         PeriodType = ktag_allThisYear
