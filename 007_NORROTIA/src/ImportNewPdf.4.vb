@@ -52,7 +52,7 @@ Partial Public Class ImportNewPdf
                             If GetFENTAROValue_content(ea.XmlEncode(ORow.Item("valuecontent"))).ToUpper.Trim = "NULL" Then
                                 ObjFinancialParameterFENTARO.Data_Company.Data_OpeningDate = 0
                             Else
-                                ObjGeneralInfoFENTARO.Data_GeneralInfo.Data = CStr(0)
+                                ObjFinancialParameterFENTARO.Data_Company.Data_OpeningDate = Val(GetFENTAROValue_content(ORow.Item("valuecontent").ToString))
                             End If
 
                         End If
