@@ -310,6 +310,8 @@ Partial Public Class ImportNewPdf
             Obj_Master = New W23ACBLL.DirectorMaster
             Dir_name = ChangeToString(_objdictAttributes(con_DirectorName & intDirCount))
             Dir_familyname = ChangeToString(_objdictAttributes(con_DirectorName_family & intDirCount))
+            Obj_Master.Data_DirectMaster.FName = Dir_name
+            Obj_Master.Data_DirectMaster.LName = Dir_familyname
             FillDirectorINDandPANData(Dir_DIN)
             intDirCount = intDirCount + 1
         Loop
@@ -332,6 +334,8 @@ Partial Public Class ImportNewPdf
                 blnNewDirector = True
                 Dir_name = ChangeToString(_objdictAttributes(con_DirectorName_Alt & intDirCount))
                 Dir_familyname = ChangeToString(_objdictAttributes(con_DirectorName_family_Alt & intDirCount))
+                Obj_Master.Data_DirectMaster.FName = Dir_name
+                Obj_Master.Data_DirectMaster.LName = Dir_familyname
                 FillDirectorINDandPANData(Dir_DIN)
             End If
             intDirCount = intDirCount + 1
@@ -407,6 +411,7 @@ Partial Public Class ImportNewPdf
                 Obj_Master = Nothing
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -537,11 +542,12 @@ Partial Public Class ImportNewPdf
             End If
 
             ' Only a successful Insert releases Obj_Master. Exceptions in this method are
-            ' swallowed by the Catch below, so the caller gets no signal of failure.
+            ' passed on to the caller by the Catch below.
             If Obj_Master.Insert(_LocalTmpCompId, objException) Then
                 Obj_Master = Nothing
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
