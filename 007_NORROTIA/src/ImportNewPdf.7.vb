@@ -102,7 +102,7 @@ Partial Public Class ImportNewPdf
         Dim code As Integer = 0
         If dsnewbankinfo IsNot Nothing Then
             If dsnewbankinfo.Tables(ElementMaster.TableName) IsNot Nothing Then
-                Dim dr() As DataRow = dsnewbankinfo.Tables(ElementMaster.TableName).Select(ElementMaster.Elementaddress & "='" & str & "'")
+                Dim dr() As DataRow = dsnewbankinfo.Tables(ElementMaster.TableName).Select(ElementMaster.Elementaddress & "='" & Replace(str, "'", "''") & "'")
                 If dr.Length > 0 Then
                     code = CInt(CompressW23ACUtil.numDbexp(dr(0).Item(ElementMaster.ElementMasId)))
 
@@ -190,14 +190,14 @@ Partial Public Class ImportNewPdf
                         Dim booArultdata As DataRow() = dsnewauditable.Tables(AuditorMaster.TableName).[Select](AuditorMaster.AudFirstname & "='" & Replace(xNode.Item(OperationResultElements.FirstName).InnerText, "'", "''") & "'")
                         ' Each matching row overwrites the same data_AudSRN fields, so AddAudSRN
                         ' after the loop queues the values of the last match only. When nothing
-                        ' matches, the fields keep their values from the previous node.
+                        ' matches, nothing is queued for the node.
                         For k = 0 To booArultdata.Length - 1
                             Dim rcpRDatarow As DataRow = booArultdata(k)
                             aa.data_AudSRN.AuditorMasId = CInt(CompressW23ACUtil.numDbexp(rcpRDatarow.Item(ElementMaster.ElementMasId).ToString()))
-                            If Not xNode.Item(OperationResultElements.FirstName) Is Nothing Then aa.data_AudSRN.SRN = CStr(CompressW23ACUtil.stringDbexp(xNode.Item(TransElements.SRNnumber).InnerText))
+                            If Not xNode.Item(TransElements.SRNnumber) Is Nothing Then aa.data_AudSRN.SRN = CStr(CompressW23ACUtil.stringDbexp(xNode.Item(TransElements.SRNnumber).InnerText))
                             aa.data_AudSRN.FlagN1 = fy
                         Next
-                        aa.AddAudSRN()
+                        If booArultdata.Length > 0 Then aa.AddAudSRN()
                     End If
                 Next
                 ' Saves all queued SRN links for the company in one call.
@@ -316,6 +316,7 @@ Partial Public Class ImportNewPdf
                 aa = Nothing
             End If
         End If
+        If aa IsNot Nothing Then aa.Insert(_LocalTmpCompId, objerr)
         aa = New GeneralInfo_BLL
         If getvalfbse(OperationResultElements.Heading_Audited4).ToLower = GenConst.Yes Then
             aa.Data_GeneralInfo.Data = CStr(GeneralInformationXBRL.Result_Audited)
