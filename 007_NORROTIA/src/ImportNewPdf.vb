@@ -90,7 +90,7 @@ Partial Public Class ImportNewPdf
                 If GetElementValByXpath("ctx||EntityType") = "BRSR" Then
 
                     _LocalTmpCompId = GetCompanyIdFrmEntityName(GetElementValByXpath("ctx||EntityName"))
-                    GetYearRange("//ONLYACLASS/ctx:xbrl/ctx:CurrentYearCompany")
+                    GetYearRange("ctx:CurrentYearCompany")
                     ' Example: if GetYearRange derives 2023, StartpageNumber is 2023 and the
                     ' context id is 2. If no year element is found, StartpageNumber keeps its
                     ' earlier value.
@@ -99,7 +99,7 @@ Partial Public Class ImportNewPdf
                     Else
                         iCurrMaxContextID = 1
                     End If
-                    If (_LocalTmpCompId = 0) Then
+                    If (_LocalTmpCompId <> 0) Then
                         ' Nothing is removed or filled unless UpdatePeriodStartYear returns True;
                         ' otherwise Msg keeps whatever that call left in it.
                         If UpdatePeriodStartYear(Msg) Then
@@ -128,7 +128,7 @@ Partial Public Class ImportNewPdf
                     Else
                         If MessageBox.Show("Record Does Not Exist. Click OK To Import New Record.", CompanyTitle, MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
                             Dim frm_ImportExitNew As New frm_ImportExitNewCase
-                            ' The dialog receives the found company id, both page numbers, the
+                            ' The dialog receives the looked-up company id, both page numbers, the
                             ' context id and the full original document, not the ONLYAClass copy.
                             frm_ImportExitNew.SendOption("import", _LocalTmpCompId, StartpageNumber, EndPageNUmber, iCurrMaxContextID, XmlPath)
                             ' The wait form is closed before the modal dialog opens, so only the
@@ -137,6 +137,7 @@ Partial Public Class ImportNewPdf
                             Dim dr1 As DialogResult = frm_ImportExitNew.ShowDialog()
                             ' After the dialog closes, its Msg1 becomes the result message.
                             Msg = frm_ImportExitNew.Msg1
+                            frm_ImportExitNew.Dispose()
                             frm_ImportExitNew = Nothing
                         End If
                         _frm_wait.Dispose()
@@ -149,6 +150,7 @@ Partial Public Class ImportNewPdf
                 End If
             End If
         End If
+        _frm_wait.Dispose()
     End Sub
     Private Sub GetYearRange(ByVal ElementPath As String)
         Dim Yearlist As XmlNodeList
