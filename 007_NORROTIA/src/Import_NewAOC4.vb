@@ -21,7 +21,7 @@ Public Class Import_NewAOC4
     Dim varSerial As String
     Dim ResultAdded As Boolean
     Sub ImportSingle_MGT7_Aoc4()
-        Dim isImported As Boolean = 1
+        Dim isImported As Boolean = False
         fileimportserialcollection = New ClsImportXMLFormAoc4
         Dim ofd As New OpenFileDialog
         ofd.Title = "Import XML file"
@@ -67,7 +67,7 @@ Public Class Import_NewAOC4
                     If isImported Then
                         ' A slash in varSerial after the import is what triggers the
                         ' duplicate-serial message.
-                        If varSerial.Contains("/") Then
+                        If varSerial IsNot Nothing AndAlso varSerial.Contains("/") Then
                             Dim serialResult As DialogResult = MessageBox.Show("Serial No Already Exists", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
