@@ -28,6 +28,7 @@ Public Class LoadAllCompany
     ''' Receives the error text when Insert fails, and InsertNData shows that text in a message box.
     ''' </summary>
     Dim m_wtbo As BrasatiaException.BrasatiaException
+    Dim m_importError As String
 
     Dim returnwait As frm_wait
 
@@ -199,7 +200,7 @@ Public Class LoadAllCompany
 
                 Dim Rws As DataRow
                 For Each Rws In m_Dls.Tables("DirectorMaster").Rows
-                    If (Convert2String(Rws("DIN")) = fname Or Convert2String(Rws("PAN")) = lname) Then
+                    If ((CStrFC(fname).Trim.Length > 0 AndAlso Convert2String(Rws("DIN")) = fname) Or (CStrFC(lname).Trim.Length > 0 AndAlso Convert2String(Rws("PAN")) = lname)) Then
                         blnReturn = True
                         Exit For
                     End If
@@ -303,6 +304,7 @@ Public Class LoadAllCompany
 
         m_DirectorM_I = New DirectorMaster
         m_wtbo = BrasatiaException.BrasatiaException.getNewObject()
+        m_importError = Nothing
         For Each item As Object In AllCode
 
             ' IDs that are 0 or less are skipped, which covers a failed Val of the company code.
@@ -313,7 +315,7 @@ Public Class LoadAllCompany
 
         ' Both outcomes close and dispose the wait form before the message box, so the dialog is
         ' not hidden behind it.
-        If m_DirectorM_I.Insert(CurrentCompanyID, m_wtbo) Then
+        If m_importError Is Nothing AndAlso m_DirectorM_I.Insert(CurrentCompanyID, m_wtbo) Then
             returnwait.Close()
             Application.DoEvents()
             returnwait.Dispose()
@@ -325,7 +327,7 @@ Public Class LoadAllCompany
             returnwait.Dispose()
             Application.DoEvents()
             Dim dialoresult As DialogResult
-            dialoresult = MessageBox.Show(m_wtbo.Message, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            dialoresult = MessageBox.Show(If(m_importError IsNot Nothing, m_importError, m_wtbo.Message), MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
@@ -365,7 +367,7 @@ Public Class LoadAllCompany
 
             End If
         Catch ex As Exception
-
+            m_importError = ex.Message
         End Try
         If Not directorDs Is Nothing Then
             If Not directorDs.Tables("Director") Is Nothing Then
