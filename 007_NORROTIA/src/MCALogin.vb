@@ -28,12 +28,16 @@ Public Class McaLogin
                 _Form.SendOption(imageStr)
                 Dim result As DialogResult = _Form.ShowDialog()
                 StrSource = _Form.CaptchaText.Trim()
+                _Form.Dispose()
+                imageStr.Dispose()
 
             End If
 
 
         Catch ex As Exception
             strMsg = ex.Message
+        Finally
+            If remotestrem IsNot Nothing Then remotestrem.Close()
         End Try
 
         ' Returns the menu page HTML, or the exception message if any step failed.
