@@ -384,6 +384,7 @@ Partial Class MdiMain
                 Dim Frm_transfermass As New ListTransferdetail()
                 Frm_transfermass.sendoption()
                 Dim dlgres4 As DialogResult = Frm_transfermass.ShowDialog
+                Frm_transfermass.Dispose()
             Else
                 If vuy Is Nothing Then
                     vuy = New Frm_Transdetails()
@@ -548,11 +549,15 @@ Partial Class MdiMain
 
 #Region "Check Password Settings"
     ''' <summary>
-    ''' Also bound directly to pmCompanyMaster.Click through Handles, so that menu item reaches this
-    ''' method without the vvb check done in pmrecptvch_Click. The company list is created only if
+    ''' Also bound directly to pmCompanyMaster.Click through Handles, so this method repeats the vvb
+    ''' check done in pmrecptvch_Click. The company list is created only if
     ''' RecIsSave ends up True.
     ''' </summary>
     Private Sub CheckPasswordSettings() Handles pmCompanyMaster.Click
+        If vvb IsNot Nothing AndAlso Not vvb.IsDisposed Then
+            vvb.Focus()
+            Exit Sub
+        End If
         Dim RecIsSave As Boolean = OneOption
         Dim BllPSet As New W23ACBLL.LoginPWSetting_BLL
 
