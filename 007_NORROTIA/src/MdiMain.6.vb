@@ -236,7 +236,13 @@ Partial Public Class MdiMain
         DownloadVideo()
     End Sub
 
-    Private Sub DownloadVideo() Handles mnu_DownloadVideo.Click
+    Private Sub mnu_DownloadVideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_DownloadVideo.Click
+        If Not bkw_VideoDownload.IsBusy Then
+            bkw_VideoDownload.RunWorkerAsync()
+        End If
+    End Sub
+
+    Private Sub DownloadVideo()
         If (Not System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\XBRLFINSTATEMENTS.MPG")) Then
             Dim strFile As String = ""
             Dim strURLOfFile As String = ""
