@@ -76,6 +76,7 @@ Partial Public Class MdiMain
         pg = New frm_wait
         pg.Show()
         Application.DoEvents()
+        Try
         Dim ObjForm8_Blll As New Form8_BLL
         Dim ds As Data.DataSet = ObjForm8_Blll.GetData(GetassType, GetBizsno)
         ' A missing table and an empty table are treated as different cases, so this check must
@@ -104,9 +105,11 @@ Partial Public Class MdiMain
 
         ' The wait window closes only after the chosen form has been shown, and DoEvents lets the
         ' close be processed before the handler returns.
+        Finally
         pg.Close()
         pg.Dispose()
         Application.DoEvents()
+        End Try
     End Sub
 
     ''' <summary>
@@ -135,15 +138,16 @@ Partial Public Class MdiMain
 
     ''' <summary>
     ''' Unlike Form 8, both no-data branches here pass option 0. The new frm18 is shown only when
-    ''' OBJcomp is Nothing; otherwise it is created, given its option and then closed without being
-    ''' shown. Only Nothing is tested, so a disposed company master form assigned earlier in
-    ''' CompanyMst still sends the handler into the Close branch.
+    ''' OBJcomp is Nothing or disposed; otherwise it is created, given its option and then closed
+    ''' without being shown. A disposed company master form assigned earlier in CompanyMst is
+    ''' treated like Nothing, so frm18 is shown.
     ''' </summary>
     Private Sub ITRRIT_Form18() Handles __n83891d7fe85c33e52c8b4e58.Click
 
         pg = New frm_wait
         pg.Show()
         Application.DoEvents()
+        Try
         Dim ObjForm18_Blll As New Form18_BLL
         Dim ds As Data.DataSet = ObjForm18_Blll.GetData(GetassType, GetBizsno)
         If Not ds.Tables("Form18_Temp") Is Nothing Then
@@ -154,7 +158,7 @@ Partial Public Class MdiMain
             Else
                 frm18 = New frm_Form18
                 frm18.Sendoption("EDIT", 0)
-                If OBJcomp Is Nothing Then
+                If OBJcomp Is Nothing OrElse OBJcomp.IsDisposed Then
                     frm18.MdiParent = objMdiMain
                     frm18.Show()
                 Else
@@ -164,7 +168,7 @@ Partial Public Class MdiMain
         Else
             frm18 = New frm_Form18
             frm18.Sendoption("EDIT", 0)
-            If OBJcomp Is Nothing Then
+            If OBJcomp Is Nothing OrElse OBJcomp.IsDisposed Then
                 frm18.MdiParent = objMdiMain
                 frm18.Show()
             Else
@@ -173,9 +177,11 @@ Partial Public Class MdiMain
         End If
 
 
+        Finally
         pg.Close()
         pg.Dispose()
         Application.DoEvents()
+        End Try
     End Sub
     ''' <summary>
     ''' The table name doubles as the option string for both the chooser and the entry form. A
@@ -187,6 +193,7 @@ Partial Public Class MdiMain
         pg = New frm_wait
         pg.Show()
         Application.DoEvents()
+        Try
         Dim ObjForm23_BLL As New Form23_BLL
         Dim ds As Data.DataSet = ObjForm23_BLL.GetData(GetassType, GetBizsno)
         If Not ds.Tables("tblForm23") Is Nothing Then
@@ -208,9 +215,11 @@ Partial Public Class MdiMain
         End If
 
 
+        Finally
         pg.Close()
         pg.Dispose()
         Application.DoEvents()
+        End Try
     End Sub
 
 
@@ -510,9 +519,9 @@ Partial Public Class MdiMain
     End Sub
     ''' <summary>
     ''' Reads F2B_ZIP and F2B_JUR from the first row of Comp_TEMP into the variables country and
-    ''' salary. Gform3B and then PrintToCrystalReport run only when both values are non-blank. If
-    ''' either is blank, a Yes/No warning is shown and the handler then ends, whichever button is
-    ''' pressed.
+    ''' salary. Gform3B and then PrintToCrystalReport run when both values are non-blank. If
+    ''' either is blank, a Yes/No warning is shown; No still runs both, and Yes ends the
+    ''' handler.
     ''' </summary>
     Private Sub frm3B_btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles __n421dd6c30feb9149b349ae67.Click
         Dim ds_CompList As Data.DataSet
@@ -537,6 +546,10 @@ Partial Public Class MdiMain
         ' the warning.
         If country.Trim.Length = 0 Or salary.Trim.Length = 0 Then
             Dim result = MessageBox.Show("Total Employees and Empoyees Remuneration both are required to complete Form 3B." & vbCr & vbCr & " Click on YES if you wish to Go back to the Data input Screen or NO to Continue ", CAPTION, System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Warning)
+            If result = DialogResult.No Then
+                Call Gform3B(country, salary, "SC", "")
+                Call PrintToCrystalReport()
+            End If
         Else
             Call Gform3B(country, salary, "SC", "")
             Call PrintToCrystalReport()
@@ -752,6 +765,7 @@ Partial Public Class MdiMain
             pg.Show()
             Application.DoEvents()
             Dim objbll As New UpdateDatabase_BLL
+            Try
             ' RepairDatabase reports success as a Boolean, and each branch closes the wait window
             ' before showing its message so the message is not hidden behind it.
             If objbll.RepairDatabase = True Then
@@ -765,9 +779,11 @@ Partial Public Class MdiMain
             End If
             ' Disposal runs after both branches, so the business object and the wait window are
             ' released whichever way the repair went.
+            Finally
             objbll.Dispose()
             pg.Dispose()
             Application.DoEvents()
+            End Try
         End If
     End Sub
     ''' <summary>
