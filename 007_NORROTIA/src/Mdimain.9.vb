@@ -16,7 +16,7 @@ Partial Public Class MdiMain
     ''' <summary>
     ''' Locates the folder that holds the e-forms executable, records it in Mca12.xml beside the
     ''' application, and launches the executable from there. The loop keeps going until a launch is
-    ''' attempted or the user cancels the folder dialog.
+    ''' attempted, the user cancels the folder dialog, or the executable cannot be placed or found.
     ''' </summary>
     Private Sub MCADownloadEFormsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MCADownloadEFormsToolStripMenuItem.Click
         ' Each pass either builds the config file or reads it. If the executable is then missing
@@ -24,6 +24,7 @@ Partial Public Class MdiMain
         ' stale location heals itself.
         While True
             Dim str_Filename As String = ""
+            Dim bln_Built As Boolean = False
             ' A missing Mca12.xml means no location has been recorded yet, so this branch works
             ' one out and writes it.
             If IO.File.Exists(Application.StartupPath & "\Mca12.xml") = False Then
@@ -63,9 +64,14 @@ Partial Public Class MdiMain
                             IO.File.WriteAllText(str_Filename & "\Mca22V20Eforms.exe", System.DateTime.Today.ToString("ddMMyyyy"))
                             IO.File.Copy(Application.StartupPath & "\Mca22V20Eforms.exe", str_Filename & "\Mca22V20Eforms.exe", True)
                         Catch ex As Exception
-                            ' Any failure while writing or copying restarts the loop from the top.
-                            ' The config is still absent, so the same folder logic runs again.
-                            Continue While
+                            ' Any failure while writing or copying removes the partial file and
+                            ' leaves the loop with a message. No config is written.
+                            Try
+                                IO.File.Delete(str_Filename & "\Mca22V20Eforms.exe")
+                            Catch
+                            End Try
+                            MessageBox.Show("Unable to copy Mca22V20Eforms.exe to " & str_Filename & "." & vbCrLf & ex.Message, DeploydetailsClass.AppName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            Exit While
                         End Try
                     End If
                 End If
@@ -85,6 +91,7 @@ Partial Public Class MdiMain
                 TW.Write(sb.ToString)
                 TW.Close()
                 TW.Dispose()
+                bln_Built = True
 
             Else
 
@@ -114,18 +121,24 @@ Partial Public Class MdiMain
             ' location was just written or just read.
             If IO.File.Exists(str_Filename & "\Mca22V20Eforms.exe") = True Then
                 Try
-                    ' The process is started and not waited on. A start failure is swallowed, and
+                    ' The process is started and not waited on. A start failure is reported, and
                     ' the loop still exits on the next line, so a failed start does not lead to a
                     ' retry.
                     Dim objproc As Process = Process.Start(str_Filename & "\Mca22V20Eforms.exe")
                 Catch ex As Exception
+                    MessageBox.Show("Unable to start " & str_Filename & "\Mca22V20Eforms.exe." & vbCrLf & ex.Message, DeploydetailsClass.AppName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
 
                 Exit While
             Else
-                ' No executable at the recorded location: the config is removed so the next pass
-                ' falls into the building branch.
+                ' No executable at the recorded location: the config is removed. A location read
+                ' from it gets another pass through the building branch; one just built ends the
+                ' loop with a message.
                 IO.File.Delete(Application.StartupPath & "\Mca12.xml")
+                If bln_Built = True Then
+                    MessageBox.Show("Mca22V20Eforms.exe was not found in " & str_Filename & ".", DeploydetailsClass.AppName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Exit While
+                End If
             End If
         End While
 
@@ -948,6 +961,7 @@ Partial Public Class MdiMain
         frmWait = New frm_wait
         frmWait.Show()
         Application.DoEvents()
+        Try
 
         Dim _result As DataSet
         Dim objBll As New Form2_BLL
@@ -983,9 +997,11 @@ Partial Public Class MdiMain
 
         ' The wait window is closed only after the chosen form has been shown. DoEvents then
         ' processes the pending repaint.
+        Finally
         frmWait.Close()
         frmWait.Dispose()
         Application.DoEvents()
+        End Try
 
     End Sub
 
