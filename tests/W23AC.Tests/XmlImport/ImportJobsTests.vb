@@ -80,6 +80,15 @@ Namespace XmlImport
         End Sub
 
         <Fact>
+        Public Sub MultiFileImportOfAnMgt73FileWithoutItsReportClosesTheWaitWindow()
+            ' Taken as an MGT-7/3 file by its class, but holding no report for the importer to read.
+            File.WriteAllText(Path.Combine(m_Folder, "MGT73.xml"), "<xbrl xmlns:fi=""http://example.org/fi""><fi:class>FORM_MGT_7_3</fi:class></xbrl>")
+            Dim list = ImportMany(Path.Combine(m_Folder, "MGT73.xml"))
+            Assert.Equal("Failed", list.Items(0).SubItems(2).Text)
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)())
+        End Sub
+
+        <Fact>
         Public Sub Form23ACManyFilesImportSavesEachFilesValuesAndMovesTheOthers()
             ' The chosen folder: a zipped warehouse file, and a file that is no zip.
             Dim folder As String = Path.Combine(m_Folder, "Many")
