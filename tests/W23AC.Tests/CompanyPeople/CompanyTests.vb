@@ -237,5 +237,18 @@ Namespace CompanyPeople
             Assert.Equal(0, deleted.Items.Count)
             Assert.Equal(0, Query("select id from comaster where Status = 'True'").Rows.Count)
         End Sub
+
+        <Fact>
+        Public Sub RestoreScreenStaysOpenWhenCIsTypedAndAltCClosesIt()
+            Dim res As New Frm_RestoreDeleteComp
+            res.SendOption()
+            Open(res)
+            ListAfterLoad(res, "lstview")
+            ' The form previews the keys typed in its lists.
+            Invoke(res, "OnKeyDown", New KeyEventArgs(Keys.C))
+            Assert.True(res.Visible)
+            Invoke(res, "OnKeyDown", New KeyEventArgs(Keys.C Or Keys.Alt))
+            Assert.False(res.Visible)
+        End Sub
     End Class
 End Namespace
