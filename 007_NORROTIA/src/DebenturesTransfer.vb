@@ -872,7 +872,7 @@ Public Class DebenturesTransfer
         balloonTip.ToolTipIcon = _TipIcon
         balloonTip.UseAnimation = True
         balloonTip.UseFading = True
-        balloonTip.Show(_Message, _Control, MousePosition.X + addXaXIS, MousePosition.Y - addyaXIS, 5000)
+        balloonTip.Show(_Message, _Control, _Control.PointToClient(MousePosition).X + addXaXIS, _Control.PointToClient(MousePosition).Y - addyaXIS, 5000)
     End Sub
 
     Private Sub AxSpreadsheet1_KeyDown(ByVal sender As Object, ByVal e As AxMicrosoft.Office.Interop.Owc11.ISpreadsheetEventSink_KeyDownEvent) Handles AxSpreadsheet1.KeyDownEvent
