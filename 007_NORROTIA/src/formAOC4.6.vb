@@ -396,11 +396,11 @@ Partial Public Class formAOC4
         ToolTip1.UseAnimation = True
         ToolTip1.UseFading = True
 
-        ' MousePosition is in screen coordinates, while ToolTip.Show takes an offset relative to
-        ' _Control. With the mouse at (400, 300) and both offsets at 150, the balloon is placed at
-        ' (550, 150) relative to the control.
-        Dim x As Integer = Control.MousePosition.X + addXaXIS
-        Dim y As Integer = Control.MousePosition.Y - addyaXIS
+        ' ToolTip.Show takes an offset relative to _Control, so the mouse position is taken in
+        ' _Control's coordinates. With the mouse at (400, 300) there and both offsets at 150, the
+        ' balloon is placed at (550, 150) relative to the control.
+        Dim x As Integer = _Control.PointToClient(Control.MousePosition).X + addXaXIS
+        Dim y As Integer = _Control.PointToClient(Control.MousePosition).Y - addyaXIS
 
         ToolTip1.Show(_Message, _Control, x, y, 3000)
     End Sub
