@@ -533,7 +533,7 @@ Public Class frm_CurrPreTaxComparison
         TTip.ToolTipIcon = _TipIcon
         TTip.UseAnimation = True
         TTip.UseFading = True
-        TTip.Show(_Message, CType(_Control, IWin32Window), Control.MousePosition.X + addXaXIS, Control.MousePosition.Y - addyaXIS, 5000)
+        TTip.Show(_Message, CType(_Control, IWin32Window), _Control.PointToClient(Control.MousePosition).X + addXaXIS, _Control.PointToClient(Control.MousePosition).Y - addyaXIS, 5000)
     End Sub
 
     Private Sub trv_Presentation_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles trv_Presentation.CellMouseLeave
