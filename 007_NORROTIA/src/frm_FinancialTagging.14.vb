@@ -236,7 +236,7 @@ Partial Public Class frm_FinancialTagging
         MyBalloon.ToolTipIcon = _TipIcon
         MyBalloon.UseAnimation = ModuleValue.TRUE_VALUE
         MyBalloon.UseFading = ModuleValue.TRUE_VALUE
-        MyBalloon.Show(_Message, _Control, Windows.Forms.Control.MousePosition.X + addXaXIS, Windows.Forms.Control.MousePosition.Y - addyaXIS, ModuleValue.CONST_DURATION)
+        MyBalloon.Show(_Message, _Control, _Control.PointToClient(Windows.Forms.Control.MousePosition).X + addXaXIS, _Control.PointToClient(Windows.Forms.Control.MousePosition).Y - addyaXIS, ModuleValue.CONST_DURATION)
     End Sub
 
     Private Sub btn_Help_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Help.ClickEvent
