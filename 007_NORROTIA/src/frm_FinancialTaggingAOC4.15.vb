@@ -210,7 +210,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         Me.mnp.ToolTipIcon = _TipIcon
         Me.mnp.UseAnimation = True
         Me.mnp.UseFading = True
-        Me.mnp.Show(_Message, _Control, System.Windows.Forms.Control.MousePosition.X + addXaXIS, System.Windows.Forms.Control.MousePosition.Y - addyaXIS, 2500)
+        Me.mnp.Show(_Message, _Control, _Control.PointToClient(System.Windows.Forms.Control.MousePosition).X + addXaXIS, _Control.PointToClient(System.Windows.Forms.Control.MousePosition).Y - addyaXIS, 2500)
     End Sub
 
     Private Sub mpa(sender As Object, e As System.EventArgs) Handles AxWebButton.ClickEvent, __nf299791cddd3d6664f667084.ClickEvent
