@@ -60,8 +60,8 @@ Public Class FrmSpecial
                         strEXE = Application.StartupPath & "\SPECIALS\" & lvw.Text & ".dll"
                         If File.Exists(strEXE) Then
 
-                            Dim mypro As Process
-                            mypro = Process.Start(strEXE)
+                            Using mypro As Process = Process.Start(strEXE)
+                            End Using
                         End If
                     End If
                 Next
@@ -81,8 +81,8 @@ Public Class FrmSpecial
                                 Dim strEXE As String
                                 strEXE = Application.StartupPath & "\SPECIALS\" & lvw.Text & ".dll"
                                 If File.Exists(strEXE) Then
-                                    Dim mypro As Process
-                                    mypro = Process.Start(strEXE)
+                                    Using mypro As Process = Process.Start(strEXE)
+                                    End Using
                                 End If
                             End If
                         Next
