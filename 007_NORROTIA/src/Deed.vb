@@ -55,7 +55,8 @@ Public Class Deed
                         ' The path is rebuilt from the item text. Files deleted since the scan are
                         ' skipped, and Process.Start opens the rest in their associated program.
                         If (System.IO.File.Exists(strPath)) Then
-                            Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strPath)
+                            Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strPath)
+                            End Using
                         End If
                     End If
                 Next
@@ -74,7 +75,8 @@ Public Class Deed
                         If (Items.Text = groupArray(counter)) Then
                             Dim strPath As String = Application.StartupPath + "\ORF\" & Items.Text & ".xml"
                             If (System.IO.File.Exists(strPath)) Then
-                                Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strPath)
+                                Using proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(strPath)
+                                End Using
                             End If
                         End If
                     Next
