@@ -76,7 +76,8 @@ Public Class Agreement
                         ' exist, so the check below skips it.
                         Dim ItemText As String = String.Concat(Application.StartupPath, "\Files\", item.Text, ".bkp")
                         If File.Exists(ItemText) Then
-                            Process.Start(ItemText)
+                            Using proc As Process = Process.Start(ItemText)
+                            End Using
                         End If
                     End If
                 Next
@@ -92,7 +93,8 @@ Public Class Agreement
                         If item.Text = FileList.Item(i) Then
                             Dim ItemText As String = String.Concat(Application.StartupPath, "\Files\", item.Text, ".bkp")
                             If File.Exists(ItemText) Then
-                                Process.Start(ItemText)
+                                Using proc As Process = Process.Start(ItemText)
+                                End Using
                             End If
                         End If
                     Next
