@@ -38,6 +38,21 @@ Namespace EForms2
         End Sub
 
         <Fact>
+        Public Sub TheB4ColumnsRow02AndTheFourthGroupsCount2KeepTheirOwnFigures()
+            Dim f = OpenShareholding()
+            AssertPlaced(Member(Of TextBox)(f, "ShareB4Row02Txt"))
+            Member(Of TextBox)(f, "ShareB4Row02Txt").Text = "5"
+            Member(Of TextBox)(f, "AbsDolDateCount2wTxt").Text = "7"
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            f.Close()
+
+            Dim g = OpenShareholding()
+            Assert.Equal("5", Member(Of TextBox)(g, "ShareB4Row02Txt").Text)
+            Assert.Equal("7", Member(Of TextBox)(g, "AbsDolDateCount2wTxt").Text)
+        End Sub
+
+        <Fact>
         Public Sub Form3BWarnsWithoutItsFiguresAndShowsTheFormWithThem()
             Dim main As New MdiMain
             m_UnderTest.Add(main)
