@@ -191,6 +191,35 @@ Namespace Registers
             Assert.Equal(expected, read())
         End Sub
         <Fact>
+        Public Sub LoansExcelLayoutReloadedForAShorterPeriodShowsOnlyItsRows()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('N Shah', 20260501)", BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO tbl_RegisterMBP (Person_Name, date_Passing) VALUES ('P Rao', 20260901)", BrasatiaException.BrasatiaException.getNewObject()))
+            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*")
+                Dim t = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(f))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm = Open(New Frm_MBPExcel1)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Dim dso As Object = Member(Of Control)(frm, "AxFramerControl4")
+            For i As Integer = 1 To 50
+                Pump()
+                If dso.ActiveDocument IsNot Nothing AndAlso CStr(dso.ActiveDocument.ActiveSheet.Range("E3").Value) = "P Rao" Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Dim sheet As Object = dso.ActiveDocument.ActiveSheet
+            Assert.Equal("P Rao", CStr(sheet.Range("E3").Value))
+            ' The period April to June holds the first loan only: the second is no longer on the sheet.
+            Member(Of DateTimePicker)(frm, "dtp_Dated").Checked = True
+            Member(Of DateTimePicker)(frm, "dtp_Dated").Value = New Date(2026, 4, 1)
+            Member(Of DateTimePicker)(frm, "dtp_from").Checked = True
+            Member(Of DateTimePicker)(frm, "dtp_from").Value = New Date(2026, 6, 30)
+            Member(Of Button)(frm, "btn_OK").PerformClick()
+            Pump()
+            Assert.Equal("N Shah", CStr(sheet.Range("E2").Value))
+            Assert.Null(sheet.Range("E3").Value)
+        End Sub
+        <Fact>
         Public Sub ContractsRegisterSavesBothGridsAndListsThemOnReopen()
             ' MBP-4 from its menu item, which gives no period: every saved row is listed.
             Dim frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
