@@ -220,6 +220,43 @@ Namespace Registers
             Assert.Null(sheet.Range("E3").Value)
         End Sub
         <Fact>
+        Public Sub LoansRegisterSavesAListedLoanWithoutTransactionDateAndMarksDatesOutOfOrder()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO tbl_RegisterMBP (Nature_Tras, Person_Name) VALUES ('Loan', 'N Shah')", BrasatiaException.BrasatiaException.getNewObject()))
+            ' The register holds a loan, so its menu item asks for the year.
+            Answers(GetType(selectdate)) = Sub(f)
+                                               Member(Of DateTimePicker)(f, "dtp_from").Value = New Date(2026, 4, 1)
+                                               Member(Of DateTimePicker)(f, "dtp_to").Value = New Date(2027, 3, 31)
+                                               Member(Of Button)(f, "btn_OK").PerformClick()
+                                           End Sub
+            Dim frm = Launch(Of Form_MBP)("MBPToolStripMenuItem")
+            Dim grid = Field(Of DataGridView)(frm, "grd__reg_FormCHG4")
+            Dim worker = Member(Of System.ComponentModel.BackgroundWorker)(frm, "BackgroundWorker1")
+            For i = 1 To 100
+                Pump()
+                If Not worker.IsBusy Then Exit For
+                Threading.Thread.Sleep(30)
+            Next
+            ' Bound first, as in the loans test above (Mono binds the grid when its binding context is first read).
+            Dim bound = grid.BindingContext
+            Assert.Equal("N Shah", CStr(grid.Rows(0).Cells(4).Value))
+            ' A loan typed below the listed one, which has no transaction date: both are saved.
+            TypeIn(grid, 1, 4, "XYZ Ltd")
+            TypeIn(grid, 1, 2, "Loan")
+            TypeIn(grid, 1, 10, New Date(2026, 6, 15).ToString("d"))
+            TypeIn(grid, 1, 3, New Date(2026, 6, 10).ToString("d"))
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM tbl_RegisterMBP ORDER BY Id")
+            Assert.True(2 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({0L, 20260610L}, saved.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Date_Mur"))))
+            ' A resolution date (10) before the transaction date (3) is marked and not saved.
+            TypeIn(grid, 1, 10, New Date(2026, 6, 1).ToString("d"))
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal(Drawing.Color.Red, grid.Rows(1).Cells(10).Style.BackColor)
+            Assert.Equal(20260615L, CLng(Rows("SELECT * FROM tbl_RegisterMBP ORDER BY Id").Rows(1)("date_Passing")))
+        End Sub
+        <Fact>
         Public Sub ContractsRegisterSavesBothGridsAndListsThemOnReopen()
             ' MBP-4 from its menu item, which gives no period: every saved row is listed.
             Dim frm = Launch(Of RegisterMBP_4)("MBP_4ToolStripMenuItem")
