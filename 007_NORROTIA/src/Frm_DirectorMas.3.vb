@@ -52,8 +52,11 @@ Partial Public Class Frm_DirectorMas
         oDirMaster.Data_DirectMaster.DesignationID = CInt(cmb_Title.SelectedValue)
         oDirMaster.Data_DirectMaster.PAN = txt_Pan.Text
         oDirMaster.Data_DirectMaster.PassPortNo = txt_DirectorPassportno.Text
-        ' The birth date is taken from the picker's value whether or not the picker is checked.
-        oDirMaster.Data_DirectMaster.DOB = WebControlCS.UtilHelper.DateToNumber(DtpDOB.Value())
+        ' The birth date is taken from the picker's value only when the picker is checked; an
+        ' unchecked picker leaves DOB at 0, the stored no-date.
+        If DtpDOB.Checked = True Then
+            oDirMaster.Data_DirectMaster.DOB = WebControlCS.UtilHelper.DateToNumber(DtpDOB.Value())
+        End If
 
 
 
@@ -254,7 +257,7 @@ Partial Public Class Frm_DirectorMas
         ' it goes back to its first entry only when it holds items.
         If Cmb_Gender.Items.Count > 0 Then Cmb_Gender.SelectedIndex = 0
         ' Each date picker is set to today's date first and then unchecked below, so
-        ' SaveMasterData treats the resignation and appointment dates as not given.
+        ' SaveMasterData treats the birth, resignation and appointment dates as not given.
         DtpDOB.Value = Date.Now.Date
         DtpDtResignation.Value = Date.Now.Date
         DtpDtApp.Value = Date.Now.Date
