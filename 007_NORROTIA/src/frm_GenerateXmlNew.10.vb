@@ -665,6 +665,7 @@ Partial Public Class frm_GenerateXmlNew
                                 End If
 
                             End If
+                            frmsign.Dispose()
                         Catch ex As Exception
                         End Try
 
