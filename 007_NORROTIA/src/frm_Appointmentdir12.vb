@@ -997,6 +997,7 @@ Public Class frm_Appointmentdir12
                                 End If
 
                             End If
+                            ObjSignPdf.Dispose()
 
                         Catch ex As Exception
                         End Try
