@@ -729,6 +729,7 @@ Public Class frm_AcountADT
                                     Dim pross As System.Diagnostics.Process = System.Diagnostics.Process.Start(file.FileName)
                                 End If
                             End If
+                            frm.Dispose()
                         Catch ex As Exception
 
                         End Try
