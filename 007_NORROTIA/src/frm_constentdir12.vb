@@ -988,6 +988,7 @@ Public Class frm_constentdir12
                             End If
 
                         End If
+                        frmsign.Dispose()
                     Catch ex As Exception
 
                     End Try
