@@ -251,6 +251,7 @@ Public Class princhg
                                 End If
 
                             End If
+                            digisign.Dispose()
                         Catch ex As Exception
 
                         End Try
