@@ -774,6 +774,7 @@ Public Class frm_Affdavit
                                     System.Diagnostics.Process.Start(savefile.FileName)
                                 End If
                             End If
+                            objsignpdf1.Dispose()
                         Catch ex As Exception
                         End Try
 
