@@ -1618,6 +1618,7 @@ Public Class frm_PanelleftBM
                                 End If
 
                             End If
+                            pdfm.Dispose()
                         Catch ex As Exception
                         End Try
 
