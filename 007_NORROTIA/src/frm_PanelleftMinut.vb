@@ -1178,6 +1178,7 @@ EndPreview:
                                     'نمایش گزارش
                                 End If
                             End If
+                            wfrmpdf.Dispose()
                         End If
                     Catch ex As Exception
 
