@@ -1376,6 +1376,7 @@ Public Class frm_LedgerFolio
                                 System.Diagnostics.Process.Start(savedlg.FileName)
                             End If
                         End If
+                        frmSign.Dispose()
                     Catch exSign As Exception
 
                     End Try
