@@ -1019,6 +1019,7 @@ Public Class frm_ACCADT
 
                                 End If
                             End If
+                            objsign.Dispose()
                         Catch ex As Exception
 
                         End Try
