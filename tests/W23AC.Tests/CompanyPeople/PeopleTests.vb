@@ -38,6 +38,23 @@ Namespace CompanyPeople
             Assert.Equal({"Ravi", "Asha"}, Field(Of ListView)(reopened, "lvwDetails").Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
         End Sub
 
+        ' A save clears the screen and unticks its birth-date picker: the next director saved is stored with no
+        ' birth date (0), not the picker's date.
+        <Fact>
+        Public Sub DirectorSavedAfterAnotherIsStoredWithNoBirthDate()
+            Query("insert into DesignationMas (Designation) values ('Managing Director')")
+            Dim frm As New Frm_DirectorMas
+            frm.Sendoption()
+            Open(frm)
+            For Each d In {({"01234567", "Ravi"}), ({"07654321", "Asha"})}
+                Field(Of Control)(frm, "wct_Din").Text = d(0)
+                Field(Of Control)(frm, "txt_DFirstName").Text = d(1)
+                Field(Of ComboBox)(frm, "cmb_Title").SelectedIndex = 0
+                Field(Of Button)(frm, "Btngenerate").PerformClick()
+            Next
+            Assert.Equal("0", CStr(Query("select DOB from DirectorMast where FName = 'Asha'").Rows(0)(0)))
+        End Sub
+
         ' The MCA portal on this machine (the McaHost setting): the captcha image, the company's signatories
         ' by CIN (a director by DIN, a secretary by PAN), a director's companies by DIN and an empty page for
         ' any other request. MBP-1's tests ask it too.
