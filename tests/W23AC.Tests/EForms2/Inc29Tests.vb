@@ -230,6 +230,34 @@ Namespace EForms2
             Assert.Equal("Nila", Field(Of TextBox)(h, "txtFirstName").Text)
         End Sub
 
+        ' With "Absolute" chosen for the ownership value and for the footnote ownership, the from-time and the
+        ' owning ratio are left empty (a value there is one to clear), and the subscriber chosen is saved.
+        <Fact>
+        Public Sub NonIndividualSubscriberWithAbsoluteOwnershipIsSavedWithNoFromTimeOrRatio()
+            Dim f As New FrmNonIndividual
+            f.Sendoption()
+            Open(f)
+            For Each entry In {"TxtBodyCorporateName=Beta Ltd", "TxtFnameNonINC=Asha", "TxtEquitynomshareNonINC=500", "txtRegoffadd1=1 Hill Road", "txtAuthrdPrsnNonINC1=2 Lake View"}
+                Field(Of TextBox)(f, entry.Split("="c)(0)).Text = entry.Split("="c)(1)
+            Next
+            Field(Of ComboBox)(f, "cmbRegState").SelectedIndex = 2
+            Member(Of Button)(f, "btnAddSubscriber").PerformClick()
+            Pump()
+            Dim list = Member(Of ListView)(f, "ListView_Sub")
+            list.Items(0).Selected = True
+            DoubleClick(list)
+            For Each entry In ("cmbPhoneType=Mobile txtAreaCode=022 txtLocalNo=2345 txtExt=12 cmbOwnershipValueAbs=Absolute txtOwner=Asha cmbOwnershipValueType=Equity " &
+                    "txtBuildingLandNumber=7 txtFloor=2 txtStreetName=Hill txtStreetNumber=1 txtCity=Pune txtPOBox=411 txtPlace=Pune cmbCurrency=INR " &
+                    "cmbParent=Relative cmbFromAr=Phone txtShareValue=100 txtFPartnershipDurationInfinite=5 cmbOwnershipAbs=Absolute " &
+                    "cmbOwnershipRes=Equity txtLegalType=LLP txtAuthCapitalInfinite=1000 txtRegNo=R1 txtNationality=Indian cmbCountry=India").Split(" "c)
+                Member(Of Control)(f, entry.Split("="c)(0)).Text = entry.Split("="c)(1)
+            Next
+            Member(Of CheckBox)(f, "chkAddDocAttestationCorrect").Checked = True
+            Member(Of Button)(f, "btnSave").PerformClick()
+            Pump()
+            Assert.Contains(m_Closed, Function(m) m.EndsWith(": Subscriber details saved."))
+        End Sub
+
         Private Shared Sub DoubleClick(ByVal c As Control)
             c.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
             Pump()
