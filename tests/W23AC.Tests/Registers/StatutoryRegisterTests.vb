@@ -167,6 +167,26 @@ Namespace Registers
             dso.Save(saved, True)
             Assert.Contains("A Rao", IO.File.ReadAllText(saved))
         End Sub
+        <Fact>
+        Public Sub ShareCertificateExcelLayoutSavesANewRowTypedInTheSheet()
+            Dim shipped As String = IO.Path.Combine(Application.StartupPath, "TemplatesExal")
+            If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TemplatesExal"), shipped)
+            Dim frm = Open(New FrmSHExealReport)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i As Integer = 1 To 20
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            ' A new certificate (no id in R), with no duplicate and no share count given.
+            Dim sheet As Object = CObj(Field(Of Control)(frm, "tbDoc1_OCX")).ActiveDocument.ActiveSheet
+            sheet.Range("C12").Value = "F-3"
+            sheet.Range("D12").Value = "S Rao"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Dim saved = Rows("SELECT * FROM Form_SH2")
+            Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
+            Assert.Equal({"F-3", "S Rao"}, {CStr(saved.Rows(0)("Folio_No")), CStr(saved.Rows(0)("P_Name"))})
+        End Sub
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
         <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
