@@ -187,6 +187,28 @@ Namespace Registers
             Assert.True(1 = saved.Rows.Count, String.Join(" | ", Messages))
             Assert.Equal({"F-3", "S Rao"}, {CStr(saved.Rows(0)("Folio_No")), CStr(saved.Rows(0)("P_Name"))})
         End Sub
+        <Fact>
+        Public Sub SweatEquityExcelLayoutSavesAnAllotmentWithNoDateOfPassingTheResolution()
+            For Each f In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.xls*")
+                Dim t = IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(f))
+                If Not IO.File.Exists(t) Then IO.File.Copy(f, t)
+            Next
+            Dim frm = Open(New FormSH_3Excel)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i As Integer = 1 To 20
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            ' Every column the sheet asks for, and F (date of passing the resolution) left blank.
+            Dim sheet As Object = Member(Of Object)(frm, "AxFramerControl2").ActiveDocument.ActiveSheet
+            For Each cell In {"D2=K Das", "E2=Allottee", "I2=100", "J2=C-1", "K2=10", "L2=10", "M2=1000", "N2=1000", "O2=None", "P2=1 year", "T2=10", "U2=Book value", "V2=A Valuer"}
+                sheet.Range(cell.Split("="c)(0)).Value = cell.Split("="c)(1)
+            Next
+            sheet.Range("S2").Value = New Date(2026, 5, 1)
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Assert.Equal({"K Das|0"}, Rows("SELECT * FROM Tbl_SHReg3").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Date_Passing_Board_Resolustion"))))
+        End Sub
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
         <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
