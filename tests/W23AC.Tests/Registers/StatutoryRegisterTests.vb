@@ -209,6 +209,35 @@ Namespace Registers
             Member(Of Button)(frm, "btn_save").PerformClick()
             Assert.Equal({"K Das|0"}, Rows("SELECT * FROM Tbl_SHReg3").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Allottee_Name")) & "|" & CStr(r("Date_Passing_Board_Resolustion"))))
         End Sub
+        <Fact>
+        Public Sub SweatEquityOptionsExcelLayoutListsThePeriodChosenAndRefusesAReversedOne()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO RegisterSH_6 (Name_of_the_Grant, Date_on_which_the_Option_Vested) VALUES ('R Iyer', 20260701)", BrasatiaException.BrasatiaException.getNewObject()))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sh_6.xls"), IO.Path.Combine(Application.StartupPath, "sh_6.xls"), True)
+            Dim frm = Open(New FormSH_6_Excel)
+            frm.sendoption(0, 0)
+            frm.Show()
+            For i As Integer = 1 To 20
+                Pump()
+                Threading.Thread.Sleep(30)
+            Next
+            Dim sheet As Object = Member(Of Object)(frm, "frmWorksheet1").ActiveDocument.ActiveSheet
+            sheet.Range("M2000").Value = ""
+            Dim period = Sub(first As Date, last As Date)
+                             Member(Of DateTimePicker)(frm, "dtp_from").Checked = True
+                             Member(Of DateTimePicker)(frm, "dtp_Dated").Checked = True
+                             Member(Of DateTimePicker)(frm, "dtp_from").Value = first
+                             Member(Of DateTimePicker)(frm, "dtp_Dated").Value = last
+                             Member(Of Button)(frm, "btn_OK").PerformClick()
+                         End Sub
+            ' A period ending before it starts, in the same year, is refused and nothing is listed.
+            period(New Date(2026, 12, 31), New Date(2026, 4, 1))
+            Assert.Contains(Messages, Function(m) m.StartsWith("Date:"))
+            Assert.Null(sheet.Range("M2000").Value)
+            ' The period that holds the grant lists it.
+            sheet.Range("M2000").Value = ""
+            period(New Date(2026, 4, 1), New Date(2026, 12, 31))
+            Assert.Equal("R Iyer", CStr(sheet.Range("M2000").Value))
+        End Sub
         ' Each Excel layout writes the saved rows of its register into the workbook (first data row, the cells named).
         <Theory>
         <InlineData("FrmCHGExcel", "INSERT INTO CHG_7 (S_No, ChargeId, Date_Creation, Amount, Name) VALUES (1, 'CH-7', 20260401, 500000, 'State Bank')", "B9 C9 G9 H9", "CH-7|01/04/2026|500000|State Bank")>
