@@ -526,8 +526,8 @@ Public Class Register_SH_2
     ''' </summary>
     Private Function Check_Date_Range() As Boolean
         Check_Date_Range = True
-        ai_grd_invf = Convert.ToInt32(UtilHelper.DateToNumber(dtp_from.Value))
-        ai_grd_invt = Convert.ToInt32(UtilHelper.DateToNumber(dtp_Dated.Value))
+        ai_grd_invf = Convert.ToInt32(UtilHelper.DateToNumber(dtp_Dated.Value))
+        ai_grd_invt = Convert.ToInt32(UtilHelper.DateToNumber(dtp_from.Value))
 
         If dtp_Dated.Checked = False Then
 
