@@ -167,10 +167,9 @@ Partial Public Class MdiMain
     ''' <summary>
     ''' Keeps a single company window as an MDI child. A new one is made when the variable is
     ''' Nothing, or when it is disposed, as happens once a modeless form is closed; calling Show on
-    ''' a disposed form would throw. Otherwise the open window is only focused. The handler also
-    ''' runs for bkw_VideoDownload.DoWork.
+    ''' a disposed form would throw. Otherwise the open window is only focused.
     ''' </summary>
-    Private Sub RegistrationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistrationToolStripMenuItem.Click, bkw_VideoDownload.DoWork
+    Private Sub RegistrationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegistrationToolStripMenuItem.Click
         If frmCompany Is Nothing Then
             frmCompany = New Frm_CompanyMas
             frmCompany.MdiParent = Me
