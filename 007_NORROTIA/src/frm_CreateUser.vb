@@ -39,7 +39,7 @@ Public Class frm_CreateUser
             End If
         End If
         ' Under Option Compare Text these equality tests ignore case, and the trimming ignores
-        ' outer spaces. The untrimmed text is what gets encrypted below. Either mismatch shows the
+        ' outer spaces. The trimmed text is what gets encrypted below. Either mismatch shows the
         ' same message and focuses the first password box.
         If (txt_Password.Text.Trim = txt_conf_pass.Text.Trim) = False Or (txt_admin_pass.Text.Trim = txt_admin_Conf_pass.Text.Trim) = False Then
             MessageBox.Show("برجاء إعادة كتابة كلمة المرور صحيحة", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -52,8 +52,8 @@ Public Class frm_CreateUser
             ex = BrasatiaException.BrasatiaException.getNewObject
             Dim login_ent = New W23ACEntity.Login_Entity
             login_ent.UserID = EncriptDecript.Encrypt(txt_UserName.Text)
-            login_ent.Pwd = EncriptDecript.Encrypt(txt_Password.Text)
-            login_ent.Admin_Pwd = EncriptDecript.Encrypt(txt_admin_pass.Text)
+            login_ent.Pwd = EncriptDecript.Encrypt(txt_Password.Text.Trim)
+            login_ent.Admin_Pwd = EncriptDecript.Encrypt(txt_admin_pass.Text.Trim)
             ' A blank e-mail is replaced by the literal placeholder before encryption, so the
             ' stored value is never an empty string.
             login_ent.email = EncriptDecript.Encrypt(CStr(IIf(txt_Email.Text.Trim.Length = 0, "&nbsp", txt_Email.Text)))
