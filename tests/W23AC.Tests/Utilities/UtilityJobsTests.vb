@@ -130,6 +130,27 @@ Namespace Utilities
         End Sub
 
         <Fact>
+        Public Sub ALoginPasswordTypedWithOuterSpacesCanBeChangedAgain()
+            Dim form = Open(Of frm_CreateUser)()
+            SaveUser(form, "clerk")
+            form.Close()
+            m_Messages.Clear()
+            Dim change = Open(Of Frm_Changepassword)()
+            Dim changeTo = Sub(oldPassword As String, newPassword As String)
+                               Field(Of CheckBox)(change, "Chk_login").Checked = True
+                               Field(Of TextBox)(change, "txt_oldLogin_pass").Text = oldPassword
+                               Field(Of TextBox)(change, "txt_newLogin_pass").Text = newPassword
+                               Field(Of TextBox)(change, "txt_confLogin_pass").Text = newPassword
+                               Field(Of Button)(change, "Btn_save").PerformClick()
+                           End Sub
+            changeTo("pw1", " pw2 ")
+            ' The next change starts from the new password as it was typed.
+            changeTo(" pw2 ", "pw3")
+            change.Close()
+            Assert.Equal({"Password changed sucessfully.", "Password changed sucessfully."}, m_Messages.ToArray())
+        End Sub
+
+        <Fact>
         Public Sub ProxySettingsAreWrittenAndReadBack()
             Dim folder As String = Path.Combine(Application.StartupPath, "SystemData")
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
