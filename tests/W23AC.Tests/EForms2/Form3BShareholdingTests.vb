@@ -74,5 +74,23 @@ Namespace EForms2
             viewer.Dispose()
             IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Temp", "Form3B_1_2023.doc"))
         End Sub
+
+        <Fact>
+        Public Sub Form3BGoesOnWithoutItsFiguresWhenTheWarningIsAnsweredNo()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            Drive = Function(d)
+                        Dim no = d.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
+                        If no IsNot Nothing Then no.PerformClick()
+                        Return no IsNot Nothing
+                    End Function
+            Member(Of ToolStripMenuItem)(main, "__n421dd6c30feb9149b349ae67").PerformClick()
+            Pump()
+            Dim viewer = main.MdiChildren.Single()
+            m_UnderTest.Add(viewer)
+            Assert.Contains("Form 3B", CStr(Member(Of Object)(viewer.Controls(0), "ActiveDocument").Content.Text))
+            viewer.Dispose()
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Temp", "Form3B_1_2023.doc"))
+        End Sub
     End Class
 End Namespace
