@@ -99,7 +99,7 @@ Public Class RegisterKmp_Ex
             If strNameOfDirectrType Is Nothing = False Then
                 If strNameOfDirectrType.Trim.Length > 0 Then
                     cmb_NameOfDir.Text = strNameOfDirectrType
-                Else
+                ElseIf cmb_NameOfDir.Items.Count > 0 Then
                     cmb_NameOfDir.SelectedIndex = 0
                 End If
             End If
@@ -116,10 +116,14 @@ Public Class RegisterKmp_Ex
         frm.Show()
         ' Lets the wait form paint before the blocking database calls start.
         System.Windows.Forms.Application.DoEvents()
-        Call LoadMasterData()
-        Call FillCombobox()
-        Call LoadFormData()
-        Call MappingFromDbToexcel()
+        Try
+            Call LoadMasterData()
+            Call FillCombobox()
+            Call LoadFormData()
+            Call MappingFromDbToexcel()
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
         frm.Close()
         System.Windows.Forms.Application.DoEvents()
         frm.Dispose()
@@ -340,7 +344,16 @@ Public Class RegisterKmp_Ex
             MyDocumnetmanger = New W23ACBLL.Rgister_BLL
             ' Adds one record per sheet row to the business object before Insert sends them. The
             ' COM references are released only after these reads are finished.
-            Call MappingFromExcelToDb()
+            Try
+                Call MappingFromExcelToDb()
+            Catch ex As Exception
+                frm.Close()
+                System.Windows.Forms.Application.DoEvents()
+                System.Windows.Forms.MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MyDocumnetmanger = Nothing
+                frm.Dispose()
+                Exit Sub
+            End Try
 
             Runtime.InteropServices.Marshal.ReleaseComObject(oWorkBook)
             Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
@@ -351,6 +364,7 @@ Public Class RegisterKmp_Ex
             ' data. Otherwise the database error text from Exepio is shown.
             If MyDocumnetmanger.Insert(CompanyFileNo, Exepio) > 0 Then
                 Call LoadMasterData()
+                Call LoadFormData()
                 Call MappingFromDbToexcel()
                 frm.Close()
                 System.Windows.Forms.Application.DoEvents()
@@ -371,8 +385,8 @@ Public Class RegisterKmp_Ex
 
     ''' <summary>
     ''' Copies rows 6 through FromDocument into Data_From_register, one row at a time, calling
-    ''' AddFrom_Reg after each. A row that throws is skipped and the loop continues with the next
-    ''' row.
+    ''' AddFrom_Reg after each. A row that throws stops the copy and the error is passed on to the
+    ''' caller.
     ''' </summary>
     Private Sub MappingFromExcelToDb()
         Dim i As Int32
@@ -416,13 +430,13 @@ Public Class RegisterKmp_Ex
                     MyDocumnetmanger.AddFrom_Reg()
 
                 Catch ex As Exception
-
+                    Throw
                 End Try
 
 
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
 
@@ -498,6 +512,12 @@ Public Class RegisterKmp_Ex
                     ' sheet row.
                     i = i + 1
                 Next
+
+                ' Clears leftover rows below the written records, up to the first blank name.
+                Do While NullToDefault(oSheet.Range(KmpCells.CompanyName & i).Value, KmpKeys.TextDefault).Trim.Length > 0
+                    oSheet.Range(KmpCells.CompanyName & i).EntireRow.ClearContents()
+                    i = i + 1
+                Loop
 
                 Runtime.InteropServices.Marshal.ReleaseComObject(oWorkBook)
                 Dim jx As Integer = Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
@@ -772,10 +792,15 @@ Public Class RegisterKmp_Ex
             If MyDocumnetmanger.DeleteRecEx(Annualreport_regist, CompanyFileNo, Exepio) Then
                 DeleteData_in_ExelSheet()
                 Call LoadMasterData()
+                Call LoadFormData()
                 Call MappingFromDbToexcel()
                 frm.Close()
                 System.Windows.Forms.Application.DoEvents()
                 Dim result1 As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(KmpMessages.DeleteDone, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                frm.Close()
+                System.Windows.Forms.Application.DoEvents()
+                System.Windows.Forms.MessageBox.Show(Exepio.DatabaseError, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Else
@@ -845,6 +870,11 @@ Public Class RegisterKmp_Ex
                 ' Copy overwrites the chosen destination if it already exists. Any failure is
                 ' shown in a plain message box.
                 System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & KmpKeys.TempFolder & myguid & KmpKeys.ExcelExtension, saveprint.FileName, True)
+                ' The framer may keep the saved file open; then it stays, and the export still succeeds.
+                Try
+                    System.IO.File.Delete(System.Windows.Forms.Application.StartupPath & KmpKeys.TempFolder & myguid & KmpKeys.ExcelExtension)
+                Catch ex As Exception
+                End Try
             Catch exx1 As Exception
                 Dim result As DialogResult = MessageBox.Show(exx1.Message)
             End Try
