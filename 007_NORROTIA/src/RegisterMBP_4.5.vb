@@ -295,6 +295,10 @@ Partial Public Class RegisterMBP_4
 
                 End If
             Catch ex As Exception
+                If fWaite IsNot Nothing AndAlso Not fWaite.IsDisposed Then
+                    fWaite.Close()
+                End If
+                MessageBox.Show(cs_delcomplete, cs_ErrorMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
             ' fWaite is a field, so this disposes whichever wait form was last created. The
             ' exception handler above absorbs any error, so the confirmation flow always ends
@@ -306,7 +310,7 @@ Partial Public Class RegisterMBP_4
         End If
     End Sub
     Private Sub cmdaddMBP3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdaddMBP3.Click
-        If irowSelected >= 0 Then
+        If irowSelected >= 0 AndAlso Not dgvDataMBP4_1.Rows(irowSelected).IsNewRow Then
             ' The prompt includes the trimmed value of column 5 of the selected row. On Yes, one
             ' blank row is inserted directly below that row.
             If MessageBox.Show(cs_confirmAddRow + UtiString(dgvDataMBP4_1.Rows(irowSelected).Cells(5).Value).Trim + cs_confirmAddRowEnd, cs_ErrorMsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes _
