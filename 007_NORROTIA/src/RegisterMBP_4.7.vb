@@ -36,7 +36,7 @@ Partial Public Class RegisterMBP_4
     ''' </summary>
     Private Function aaxy() As Boolean
         ' Data Validation Function
-        Dim returnValue As Boolean = False   ' Do not save the master and details of the form if some error is shown
+        Dim returnValue As Boolean = True   ' Do not save the master and details of the form if some error is shown
         Dim rowIndex As Integer
         Dim startingNewRow As Integer
 
@@ -112,13 +112,14 @@ Partial Public Class RegisterMBP_4
     Private Sub ucu(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' Invoke waits until the UI thread has run the delegate, while BeginInvoke only queues
-            ' it. Any exception is caught and ignored, so the worker ends normally.
+            ' it. Any exception is rethrown, so the worker reports it as an error.
             If Me.InvokeRequired Then
                 Me.Invoke(New dc(AddressOf ucv))
             Else
                 Dim result As IAsyncResult = Me.BeginInvoke(New dc(AddressOf ucv))
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -167,7 +168,7 @@ Partial Public Class RegisterMBP_4
                     End If
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             If uco IsNot Nothing Then uco.Dispose()
             Application.DoEvents()
@@ -200,6 +201,7 @@ Partial Public Class RegisterMBP_4
         ' ShowDialog then blocks until the user closes it.
         frmColCdsReportOptions.sendoption(ReportTitle, LoadId, WindowPosition)
         Dim dlgResult = frmColCdsReportOptions.ShowDialog
+        frmColCdsReportOptions.Dispose()
         frmColCdsReportOptions = Nothing
     End Sub
 #End Region
