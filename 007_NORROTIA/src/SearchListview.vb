@@ -4,9 +4,9 @@ Imports System.Runtime.InteropServices
 ''' Finds items in a Windows Forms ListView by sending native list-view messages through user32
 ''' SendMessage, then selects, focuses and scrolls to what it finds. Search and AdvanceSearch both
 ''' first ask the control for an item matching the typed string under the caller's LVFI flags, which
-''' default to a prefix match. Only when that call returns an index above zero do they clear the
-''' current selection. Search then selects that single item, while AdvanceSearch selects every item
-''' whose text contains the string. GetSubItemRect separately asks the control for an item's
+''' default to a prefix match. Search clears the current selection only when that call finds an
+''' item, then selects that single item; AdvanceSearch always clears it and selects every item
+''' whose text contains the string. GetSubItemRect separately asks the control for a sub-item's
 ''' rectangle and returns it as a Rectangle.
 ''' </summary>
 Public Class SearchListview
@@ -17,10 +17,11 @@ Public Class SearchListview
     Private Shared LV_FIRST As Integer = &H1000
     Private Shared LVM_FINDITEM As Integer = LV_FIRST + 13
     Private Shared LVM_GETITEMRECT As Integer = LV_FIRST + 14
+    Private Shared LVM_GETSUBITEMRECT As Integer = LV_FIRST + 56
 
     ''' <summary>
-    ''' These codes are written into RECT.left before LVM_GETITEMRECT is sent, to choose which part
-    ''' of the item to measure.
+    ''' These codes are written into RECT.left before LVM_GETSUBITEMRECT is sent, to choose which
+    ''' part of the sub-item to measure.
     ''' </summary>
     Public Shared LVIR_BOUNDS As Integer = 0
     Public Shared LVIR_ICON As Integer = 1
@@ -40,12 +41,12 @@ Public Class SearchListview
 
     ''' <summary>
     ''' Field order and types must mirror the native structure because it is passed by reference to
-    ''' the control; CharSet.Auto with LPTStr marshals psz as a native string.
+    ''' the control; LPStr marshals psz as an ANSI string, as the ANSI find message expects.
     ''' </summary>
     <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)> _
     Private Structure LVFINDINFO
         Public flags As UInteger
-        <MarshalAs(UnmanagedType.LPTStr)> _
+        <MarshalAs(UnmanagedType.LPStr)> _
         Public psz As String
         Public lParam As IntPtr
         Public pt As POINT
@@ -88,8 +89,8 @@ Public Class SearchListview
         ' A start index of -1 makes the control search from the first item; the call returns the
         ' matching index or -1.
         fItem = SendMessage(lvList.Handle, Convert.ToUInt32(LVM_FINDITEM), -1, rcBounds)
-        ' Nothing changes unless the returned index is above zero; -1 means no match.
-        If fItem > 0 Then
+        ' Nothing changes unless the returned index is zero or above; -1 means no match.
+        If fItem >= 0 Then
             Dim itemx As ListViewItem
             ' Clearing every selection first leaves only the found item selected on a multi-select
             ' list.
@@ -127,7 +128,8 @@ Public Class SearchListview
         SearchLength = Strss.Length
         fItem = SendMessage(lvList.Handle, Convert.ToUInt32(LVM_FINDITEM), -1, rcBounds)
 
-        If fItem > 0 Then
+        ' The containment pass runs whether or not an item starts with the text (-1).
+        If fItem >= -1 Then
             Dim itemx As ListViewItem
             For Each item As ListViewItem In lvList.Items
                 item.Selected = False
@@ -157,19 +159,19 @@ Public Class SearchListview
     End Sub
 
     ''' <summary>
-    ''' Returns the item's rectangle in the list's client coordinates, or an empty rectangle when
-    ''' the control reports failure.
+    ''' Returns the sub-item's rectangle in the list's client coordinates, or an empty rectangle
+    ''' when the control reports failure.
     ''' </summary>
     Public Function GetSubItemRect(ByRef lvList As ListView, ByVal iItem As Integer, ByVal sItem As Integer, Optional ByVal tmpflag As Integer = 0) As Rectangle
         Dim rcBounds As RECT
         rcBounds = New RECT
         rcBounds.top = sItem
         ' tmpflag carries an LVIR code in RECT.left, where the message reads it; the default of 0
-        ' is LVIR_BOUNDS, the whole item.
+        ' is LVIR_BOUNDS, the whole sub-item (the whole item for sub-item 0).
         rcBounds.left = tmpflag
 
         Dim iRetVal As Integer
-        iRetVal = SendMessage(lvList.Handle, Convert.ToUInt32(LVM_GETITEMRECT), iItem, rcBounds)
+        iRetVal = SendMessage(lvList.Handle, Convert.ToUInt32(LVM_GETSUBITEMRECT), iItem, rcBounds)
         ' check if error occured.
         If iRetVal = 0 Then
             Return New Rectangle(0, 0, 0, 0)
