@@ -96,9 +96,9 @@ Partial Public Class frm_ShareApplicationMaster
         Dim GList As New List(Of String)
         Dim autoString As AutoCompleteStringCollection
 
-        ' Every name is collected before anything is handed to the text box. If one row throws,
-        ' for example a DBNull name where CStr raises InvalidCastException, the Catch discards the
-        ' whole batch. The box then keeps its previous custom source.
+        ' Every name is collected before anything is handed to the text box. Rows whose name is
+        ' DBNull are skipped. If one row still throws, the Catch discards the whole batch. The box
+        ' then keeps its previous custom source.
         Try
             ' The source type is set before the list is built, so an exception later on still
             ' leaves CustomSource selected.
@@ -113,8 +113,10 @@ Partial Public Class frm_ShareApplicationMaster
 
                     Dim DR As DataRow
                     For Each DR In ds_Director.Tables(mPublic.getWord(244031)).Rows
-                        GString = CStr(DR(mPublic.getWord(244054)))
-                        GList.Add(GString)
+                        If Not IsDBNull(DR(mPublic.getWord(244054))) Then
+                            GString = Convert.ToString(DR(mPublic.getWord(244054)))
+                            GList.Add(GString)
+                        End If
                     Next
                 End If
             End If
