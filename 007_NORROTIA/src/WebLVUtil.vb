@@ -17,15 +17,15 @@ Public Class WebLVUtil
     ''' </summary>
     <StructLayoutAttribute(LayoutKind.Sequential)> _
     Public Structure ItemHD
-        Public _Iprm As Integer
-        Dim _Img As Integer
-        Public _Order As Integer
         Public _Mask As Integer
         Dim _CXY As Integer
         <MarshalAs(UnmanagedType.LPTStr)> Public Text_Psz As String
         Dim hPtr As IntPtr
         Dim MaxText_ch As Integer
         Dim frmt As Integer
+        Public _Iprm As Integer
+        Dim _Img As Integer
+        Public _Order As Integer
     End Structure
 
     <DllImport("USER32.DLL", EntryPoint:="SendMessage")> _
@@ -61,8 +61,8 @@ Public Class WebLVUtil
             _Prevtcolmhditm._Mask = Win.HDI_FROMAT
 
             _Ipram = MES.Invoke(_HWindPtr, Win.HDM_GETITEM, wParam, _Prevtcolmhditm)
-            ' Every bit outside Win.HDF_LEFT is cleared, along with Win.HDF_SORTUP.
-            _Prevtcolmhditm.frmt = _Prevtcolmhditm.frmt And (Win.HDF_LEFT) And (Not Win.HDF_SORTUP)
+            ' Only Win.HDF_SORTDOWN and Win.HDF_SORTUP are cleared.
+            _Prevtcolmhditm.frmt = _Prevtcolmhditm.frmt And (Not Win.HDF_SORTDOWN) And (Not Win.HDF_SORTUP)
 
             _Ipram = MES.Invoke(_HWindPtr, Win.HDM_SETITEM, wParam, _Prevtcolmhditm)
         End If
