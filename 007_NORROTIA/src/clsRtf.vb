@@ -70,7 +70,14 @@ Public Class ClsRtf
                         ReadFile(guid)
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "Registration", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Finally
+                    Try
+                        If guid IsNot Nothing AndAlso System.IO.File.Exists(rtfsessionpath & "\" & guid) Then
+                            System.IO.File.Delete(rtfsessionpath & "\" & guid)
+                        End If
+                    Catch ex As Exception
+                    End Try
                 End Try
 
             Else
@@ -80,17 +87,19 @@ Public Class ClsRtf
         Return _HT
     End Function
     ''' <summary>
-    ''' Fills the shared _HT from the control nodes of a copied template. Any load or parse error is
-    ''' swallowed, leaving _HT with whatever was added before the failure.
+    ''' Fills the shared _HT from the control nodes of a copied template. A load error is passed to the
+    ''' caller; any parse error is swallowed, leaving _HT with whatever was added before the failure.
     ''' </summary>
     Private Function ReadFile(ByVal Filename As String) As Boolean
         Dim rtfTree As New Net.Sgoliver.NRtfTree.Core.RtfTree
         Dim ReturnVal As Boolean = False
         Dim hashtype As New Hashtable
+        Dim hashname As New Hashtable
         Try
             Dim report As Integer = rtfTree.LoadRtfFile(rtfsessionpath & "\" & Filename)
         Catch ex As Exception
             ReturnVal = False
+            Throw
         End Try
 
         Try
@@ -118,13 +127,14 @@ Public Class ClsRtf
                         hashtype(myarrylist(4)) = i + 1
                         i = hashtype(myarrylist(4))
                     End If
-                    If Not _HT.Contains(WebControlCS.RtfUtils.GotValue(myarrylist(2)).Trim) Then
+                    If Not hashname.Contains(WebControlCS.RtfUtils.GotValue(myarrylist(2)).Trim) Then
                         If myarrylist(3).PropertiesStr = "shd=" & value.ToString Then
                             value = value + 1
                         Else
                             ' Hashtable.Add throws on a duplicate key; the per-node Catch absorbs
                             ' it, so only the first field with a given name;value pair is kept.
                             _HT.Add(WebControlCS.RtfUtils.GotValue(myarrylist(2)).Trim & ";" & WebControlCS.RtfUtils.GotValue(myarrylist(4)).Trim, "")
+                            hashname.Add(WebControlCS.RtfUtils.GotValue(myarrylist(2)).Trim, Nothing)
                         End If
                     End If
                 Catch ex As Exception
@@ -261,14 +271,19 @@ Public Class ClsRtf
                         WebControlCS.RtfUtils.FormatRTFdoc(st, mRtfTree)
                         Try
                             Try
-                                ' Save errors are swallowed silently, so the caller learns of no
-                                ' failure.
+                                ' Save errors are reported to the user and leave the result
+                                ' False.
                                 st.SaveRtf(rtfsessionpath & "\" & FName)
+                                ReturnVal = True
                             Catch ex As Exception
-
+                                MessageBox.Show("Unable to save the report")
                             End Try
                         Catch ex As Exception
                         End Try
+                    Catch ex As Exception
+                    End Try
+                    Try
+                        System.IO.File.Delete(rtfsessionpath & "\" & guid)
                     Catch ex As Exception
                     End Try
 
@@ -293,6 +308,8 @@ Public Class ClsRtf
             Dim report As Integer = mRtfTree.LoadRtfFile(FName)
         Catch ex As Exception
             ReturnVal = False
+            MsgBox(ex.Message.ToString)
+            Return ReturnVal
         End Try
 
         Try
@@ -320,8 +337,9 @@ Public Class ClsRtf
             Try
                 Try
                     st.SaveRtf(Savefilename)
+                    ReturnVal = True
                 Catch ex As Exception
-
+                    Throw
                 End Try
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
