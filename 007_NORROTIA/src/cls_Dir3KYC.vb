@@ -181,11 +181,11 @@ Public Class cls_Dir3KYC
                             ' three-argument overload. The type code is parsed with CInt, so
                             ' non-numeric text in that column raises InvalidCastException and
                             ' stops the whole file.
-                            Dim w111 As System.Text.StringBuilder = Arrayxml.Append(DataRef.Conv.ConverToString(Me.QueryDataInCheck(DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931380))), DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931353))), CInt(DataRef.Conv.ConverToString(row(DataRef.Txt.Value(305494)), DataRef.Txt.Value(220912))))))
+                            Dim w111 As System.Text.StringBuilder = Arrayxml.Append(System.Security.SecurityElement.Escape(CStr(DataRef.Conv.ConverToString(Me.QueryDataInCheck(DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931380))), DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931353))), CInt(DataRef.Conv.ConverToString(row(DataRef.Txt.Value(305494)), DataRef.Txt.Value(220912))))))))
                         ElseIf DataRef.Conv.ConverToString(row(DataRef.Txt.Value(931328)), DataRef.Txt.Value(220912)) = DataRef.Num.Value(738164) Then
                             ' The two-argument overload decides by column name alone and builds
                             ' values joined from several fields.
-                            Arrayxml.Append(DataRef.Conv.ConverToString(Me.QueryDataInCheck(DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931380))), DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931353))))))
+                            Arrayxml.Append(System.Security.SecurityElement.Escape(CStr(DataRef.Conv.ConverToString(Me.QueryDataInCheck(DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931380))), DataRef.Conv.TrimAll(row(DataRef.Txt.Value(931353))))))))
                         End If
                         ' The closing tag is written whatever the value was, so a missing value
                         ' gives an empty element rather than dropping it.
@@ -210,7 +210,7 @@ Public Class cls_Dir3KYC
         Select Case ColumnName.Trim()
             Case DataRef.Txt.Value(992964).Trim()
                 If Not ds_directormaster Is Nothing Then
-                    If Not ds_directormaster.Tables(DataRef.Txt.Value(291497)) Is Nothing Then
+                    If Not ds_directormaster.Tables(Tname) Is Nothing AndAlso ds_directormaster.Tables(Tname).Rows.Count > 0 Then
                         ' Joins three name columns through DataRef.Conv.JoinName. The second and
                         ' third are lowered and trimmed, while the first is passed as stored.
                         Tvalue = DataRef.Conv.JoinName(DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738180))(DataRef.Txt.Value(244054)), DataRef.Txt.Value(244065)).ToString(), DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738184))(DataRef.Txt.Value(244068)), DataRef.Txt.Value(244065)).ToString().ToLower().Trim(), DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738188))(DataRef.Txt.Value(244079)), DataRef.Txt.Value(244065)).ToString().ToLower().Trim())
@@ -218,13 +218,13 @@ Public Class cls_Dir3KYC
                 End If
             Case DataRef.Txt.Value(992991).Trim()
                 If Not ds_directormaster Is Nothing Then
-                    If Not ds_directormaster.Tables(DataRef.Txt.Value(291497)) Is Nothing Then
+                    If Not ds_directormaster.Tables(Tname) Is Nothing AndAlso ds_directormaster.Tables(Tname).Rows.Count > 0 Then
                         Tvalue = DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738200))(DataRef.Txt.Value(288080)), DataRef.Txt.Value(244065)).ToString()
                     End If
                 End If
             Case DataRef.Txt.Value(283355).Trim()
                 If Not ds_directormaster Is Nothing Then
-                    If Not ds_directormaster.Tables(DataRef.Txt.Value(291497)) Is Nothing Then
+                    If Not ds_directormaster.Tables(Tname) Is Nothing AndAlso ds_directormaster.Tables(Tname).Rows.Count > 0 Then
                         Tvalue = DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738212))(DataRef.Txt.Value(283355)), DataRef.Txt.Value(244065)).ToString()
                     End If
                 End If
@@ -234,7 +234,7 @@ Public Class cls_Dir3KYC
             Case DataRef.Txt.Value(993030).Trim()
                 If Not ds_directormaster Is Nothing Then
                     If Not ds_directormaster.Tables(DataRef.Txt.Value(291466)) Is Nothing Then
-                        If Not ds_directormaster.Tables(DataRef.Txt.Value(291466)) Is Nothing Then
+                        If Not ds_directormaster.Tables(Tname) Is Nothing AndAlso ds_directormaster.Tables(Tname).Rows.Count > 0 Then
                             If DataRef.Conv.TrimAll(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738224))(DataRef.Txt.Value(403171))).Trim().Length > DataRef.Num.Value(738228) Then
                                 Tvalue = DataRef.Conv.ConverToString(ds_directormaster.Tables(Tname).Rows(DataRef.Num.Value(738232))(DataRef.Txt.Value(403171)), DataRef.Txt.Value(244065)).ToString()
                             End If
