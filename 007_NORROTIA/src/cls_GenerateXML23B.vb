@@ -189,7 +189,7 @@ Public Class cls_GenerateXML23B
 
                             ' F is the function name that the single-argument overload matches
                             ' case-insensitively.
-                            XBRLBuilder.Append(NullValue(Me.GetFunctionVal(NullToString(dr("F")))))
+                            XBRLBuilder.Append(NullValue(System.Security.SecurityElement.Escape(Me.GetFunctionVal(NullToString(dr("F"))))))
 
                         End If
 
@@ -225,8 +225,8 @@ Public Class cls_GenerateXML23B
                         If fdt = 0 Then
                             functionRetVal = CDbl(NullValue(drw(0)("ftext"), 0)).ToString("0.00")
                         ElseIf fdt = 1 Then
-                            ' fdt 1 passes the text through unchanged, without trimming.
-                            functionRetVal = NullValue(drw(0)("ftext"), "")
+                            ' fdt 1 passes the text through with XML special characters escaped, without trimming.
+                            functionRetVal = System.Security.SecurityElement.Escape(CStr(NullValue(drw(0)("ftext"), "")))
                         ElseIf fdt = 2 Then
                             ' fdt 2 turns a flag into checkbox text; field c91c has three states
                             ' (1 checked, 2 empty text, anything else unchecked), while every
