@@ -23,8 +23,8 @@ Public Class cls_GenerateXMLForm66
     ''' </summary>
     Private zds_InputData As DataSet
     ''' <summary>
-    ''' Output buffer created only in the constructor and never cleared, so each GenerateXml call
-    ''' appends to whatever earlier calls wrote before saving the whole buffer.
+    ''' Output buffer created only in the constructor and emptied at the start of each GenerateXml
+    ''' call, so each saved file holds only that call's output.
     ''' </summary>
     Private zFormData As StringBuilder
     Private zFYear As Integer
@@ -153,6 +153,7 @@ Public Class cls_GenerateXMLForm66
     ''' </summary>
     Public Sub GenerateXml(ByVal PdfPath As String)
         'Write Header
+        zFormData.Length = 0
         Dim sb As StringBuilder = zFormData.Append(SubRSREGIS.Str_Header)
 
         'Add Form
@@ -300,7 +301,7 @@ Public Class cls_GenerateXMLForm66
             End If
         ElseIf strCheck = SubRSREGIS.StrKeyContact.Trim().ToLower() Then
             If zds_InputData IsNot Nothing Then
-                If zds_InputData.Tables(SubRSREGIS.StrCompany) IsNot Nothing Then
+                If zds_InputData.Tables(SubRSREGIS.StrCompany) IsNot Nothing AndAlso zds_InputData.Tables(SubRSREGIS.StrCompany).Rows.Count > 0 Then
                     If zds_InputData.Tables(SubRSREGIS.StrAddress) IsNot Nothing Then
                         ' Address rows are matched by appending the first company row's id to
                         ' StrCompanyIdFilter; the first match's contact is returned untrimmed.
@@ -374,7 +375,7 @@ Public Class cls_GenerateXMLForm66
             End If
         ElseIf strCheck = SubRSREGIS.StrKeyAddress.Trim().ToLower() Then
             If zds_InputData IsNot Nothing Then
-                If zds_InputData.Tables(SubRSREGIS.StrCompany) IsNot Nothing Then
+                If zds_InputData.Tables(SubRSREGIS.StrCompany) IsNot Nothing AndAlso zds_InputData.Tables(SubRSREGIS.StrCompany).Rows.Count > 0 Then
                     If zds_InputData.Tables(SubRSREGIS.StrAddress) IsNot Nothing Then
                         Dim drAddress() As DataRow = zds_InputData.Tables(SubRSREGIS.StrAddress).Select(SubRSREGIS.StrCompanyIdFilter & zds_InputData.Tables(SubRSREGIS.StrCompany).Rows(0).Item(SubRSREGIS.StrCompanyId))
                         If drAddress.Length > 0 Then
