@@ -120,7 +120,7 @@ Public Class cls_GenerateXML_FormADT1
             Case aafz.aazk(213).Trim.ToLower
                 If Me._dsFormData IsNot Nothing Then
                     If Me._dsFormData.Tables(aafz.aazk(206)) IsNot Nothing Then
-                        If Me._dsFormData.Tables(aafz.aazk(267)) IsNot Nothing Then
+                        If Me._dsFormData.Tables(aafz.aazk(206)).Rows.Count > 0 AndAlso Me._dsFormData.Tables(aafz.aazk(267)) IsNot Nothing Then
                             ' The filter joins the looked-up prefix with the record's
                             ' aafz.aazk(17) value, so only rows tied to that record match. Only
                             ' the first match is used.
@@ -137,7 +137,7 @@ Public Class cls_GenerateXML_FormADT1
             Case aafz.aazk(212).Trim.ToLower
                 If Me._dsFormData IsNot Nothing Then
                     If Me._dsFormData.Tables(aafz.aazk(206)) IsNot Nothing Then
-                        If Me._dsFormData.Tables(aafz.aazk(267)) IsNot Nothing Then
+                        If Me._dsFormData.Tables(aafz.aazk(206)).Rows.Count > 0 AndAlso Me._dsFormData.Tables(aafz.aazk(267)) IsNot Nothing Then
                             _DrowArray = Me._dsFormData.Tables(aafz.aazk(267)).Select(aafz.aazk(191) & Me._dsFormData.Tables(aafz.aazk(206)).Rows(0).Item(aafz.aazk(17)))
                             If _DrowArray.Length > 0 Then
                                 ' Each of the four leading parts is added only when non-empty, and
@@ -588,8 +588,8 @@ Public Class cls_GenerateXML_FormADT1
         ' output.
         Dim _decNode As Integer = 0
         If Me._dsFormData IsNot Nothing Then
-            Dim _sb As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(112))
-            If Me._dsFormData.Tables(aafz.aazk(83)) IsNot Nothing Then
+            If Me._dsFormData.Tables(aafz.aazk(83)) IsNot Nothing AndAlso Me._dsFormData.Tables(aafz.aazk(83)).Rows.Count > 0 Then
+                Dim _sb As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(112))
                 For Each ise As DataRow In Me._dsFormData.Tables(aafz.aazk(83)).Rows
                     _decNode = _decNode + 1
                     Dim _sb1 As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(155))
@@ -635,14 +635,13 @@ Public Class cls_GenerateXML_FormADT1
                     Dim _sb24 As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(518))
                     Dim _sb25 As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(519))
                 Next
+                ' Closes the wrapper opened above. It is written only when the table has rows.
+                Dim _sbEnd As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(313))
             End If
-            ' Closes the wrapper opened above. When the table is missing, only the opening and
-            ' closing fragments are written, with nothing between them.
-            Dim _sbEnd As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(313))
         End If
         ' Runs when no appointment row was written, because the dataset, the table or its rows are
         ' absent. It appends a block of fixed fragments with no values. With an empty table, this
-        ' block follows the empty wrapper already written above.
+        ' block is the only wrapper written.
         If _decNode = 0 Then
             Dim _sb As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(112))
             Dim _sb1 As System.Text.StringBuilder = _sbXml.Append(aafz.aazk(155))
