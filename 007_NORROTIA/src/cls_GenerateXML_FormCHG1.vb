@@ -129,7 +129,7 @@ Public Class cls_GenerateXML_FormCHG1
             Case "a5010a1000".Trim.ToLower        ''05 Change Person's Full Name
                 If Not mDataDS Is Nothing Then
                     If Not mDataDS.Tables("") Is Nothing Then
-                        If Not mDataDS.Tables("") Is Nothing Then
+                        If mDataDS.Tables("").Rows.Count > 0 Then
                             ' The filter is built from the first row's company_id without quotes,
                             ' so a company_id of 42 gives "company_id=42" and Select compares it
                             ' as a number.
@@ -146,7 +146,7 @@ Public Class cls_GenerateXML_FormCHG1
             Case "a5010a3007".Trim.ToLower        ''06 Change Person's Residential/Contact Phone Num
                 If Not mDataDS Is Nothing Then
                     If Not mDataDS.Tables("") Is Nothing Then
-                        If Not mDataDS.Tables("") Is Nothing Then
+                        If mDataDS.Tables("").Rows.Count > 0 Then
                             Dim mdl_FilterStr As String = ("company_id=" & mDataDS.Tables("").Rows(0)("company_id"))
                             Dim D1 As DataRow() = mDataDS.Tables("").Select(mdl_FilterStr)
                             If D1.Length > 0 Then
@@ -962,7 +962,7 @@ Public Class cls_GenerateXML_FormCHG1
         ' placeholder block at the end is added.
         Dim count As Integer = 0
         If Not mDataDS Is Nothing Then
-            If Not mDataDS.Tables("") Is Nothing Then
+            If Not mDataDS.Tables("") Is Nothing AndAlso mDataDS.Tables("").Rows.Count > 0 Then
                 ' The opening tag, including its name and version attributes, is a fixed literal.
                 mXml.Append("<form method='XML' name='Form_CH_REG_CHG2_CHG5 mdl' version='1.0'>")
 
@@ -987,9 +987,9 @@ Public Class cls_GenerateXML_FormCHG1
                     count = count + 1
                 Next
 
+                ' Appended after the loop, closing the form opened above.
+                mXml.Append("</form>")
             End If
-            ' Appended whenever the dataset exists, after the loop.
-            mXml.Append("</form>")
         End If
         ' With no rows written, a single form holding empty keyin_staff_id and keyin_fee elements
         ' is written so the section is never missing from the output.
@@ -1017,7 +1017,7 @@ Public Class cls_GenerateXML_FormCHG1
         ' history is written.
         Dim count As Integer = 0
         If Not mDataDS Is Nothing Then
-            If Not mDataDS.Tables("") Is Nothing Then
+            If Not mDataDS.Tables("") Is Nothing AndAlso mDataDS.Tables("").Rows.Count > 0 Then
                 mXml.Append("<status_history>")
                 ' Each row adds its fields in a fixed order; all values pass through CStr and vxv,
                 ' so the text written depends on what vxv returns for each stored value.
@@ -1057,8 +1057,8 @@ Public Class cls_GenerateXML_FormCHG1
                     mXml.Append("")
                     count = count + 1
                 Next
+                mXml.Append("</status_history>")
             End If
-            mXml.Append("</status_history>")
         End If
         ' With no rows written, one status_history element with every child element empty is
         ' appended, keeping the section present in the output.
