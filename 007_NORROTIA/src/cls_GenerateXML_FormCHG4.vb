@@ -123,7 +123,7 @@ Public Class cls_GenerateXML_FormCHG4
                         ' selects a structure row by ELEMENT_VAL, and that row's ATTRIBUTE_ID
                         ' becomes the value.
                         Dim _dr() As DataRow = mds_Data.Tables("Form17_CHG4").Select("F_YEAR=" & mdl_FYear)
-                        If _dr.Length > 0 Then
+                        If _dr.Length > 0 AndAlso NullToString(_dr(0)("STEP_ID")).Trim.Length > 0 Then
                             Dim _dr1() As DataRow = mds_XMLStructure.Tables("XML_Structure_MAS").Select("ELEMENT_VAL=" & NullToValue(_dr(0)("STEP_ID"), ""))
                             If _dr1.Length > 0 Then
                                 _ReturnValue = NullToString(_dr1(0)("ATTRIBUTE_ID")).Trim
@@ -148,7 +148,7 @@ Public Class cls_GenerateXML_FormCHG4
             Case "OwnerNameDetails_CHG4".Trim.ToLower   ' Owner Name & Address
                 If Not mds_Data Is Nothing Then
                     If Not mds_Data.Tables("Form17_CHG4") Is Nothing Then
-                        If Not mds_Data.Tables("Form17_Org") Is Nothing Then
+                        If Not mds_Data.Tables("Form17_Org") Is Nothing AndAlso mds_Data.Tables("Form17_CHG4").Rows.Count > 0 Then
                             ' Joins the filing row to the organisation table: the CompanyName
                             ' column of the first Form17_CHG4 row holds the Com_ID to match.
                             Dim _CompanyName() As DataRow = mds_Data.Tables("Form17_Org").Select("Com_ID=" & mds_Data.Tables("Form17_CHG4").Rows(0)("CompanyName"))
@@ -169,7 +169,7 @@ Public Class cls_GenerateXML_FormCHG4
             Case "OwnerAddrDetailsOfShipping_CHG4".Trim.ToLower  ' Owner Address Detail Of Shipping
                 If Not mds_Data Is Nothing Then
                     If Not mds_Data.Tables("Form17_CHG4") Is Nothing Then
-                        If Not mds_Data.Tables("Form17_Org") Is Nothing Then
+                        If Not mds_Data.Tables("Form17_Org") Is Nothing AndAlso mds_Data.Tables("Form17_CHG4").Rows.Count > 0 Then
                             Dim _drr() As DataRow = mds_Data.Tables("Form17_Org").Select("Com_ID=" & mds_Data.Tables("Form17_CHG4").Rows(0)("CompanyName"))
                             If _drr.Length > 0 Then
                                 ' Blank address lines are skipped together with their dash. The
@@ -319,9 +319,9 @@ Public Class cls_GenerateXML_FormCHG4
                         ' through getContent, and 2 computes one through GetFieldValue. Any other
                         ' type leaves the element empty.
                         If NullToValue(_dr("XBRL_ELEMENT_TYPE")) = 1 Then
-                            mdl_XBRL.Append(NullToValue(getContent(NullToString(_dr("Form17EntityTableName")), NullToString(_dr("Form17VariableName")), NullToString(_dr("Form17VariableType")))))
+                            mdl_XBRL.Append(NullToValue(System.Security.SecurityElement.Escape(getContent(NullToString(_dr("Form17EntityTableName")), NullToString(_dr("Form17VariableName")), NullToString(_dr("Form17VariableType"))))))
                         ElseIf NullToValue(_dr("XBRL_ELEMENT_TYPE")) = 2 Then
-                            mdl_XBRL.Append(NullToValue(GetFieldValue(NullToString(_dr("FieldNameForDataField")))))
+                            mdl_XBRL.Append(NullToValue(System.Security.SecurityElement.Escape(GetFieldValue(NullToString(_dr("FieldNameForDataField"))))))
                         End If
                         ' The closing tag repeats the same prefix and element name as the opening
                         ' tag.
