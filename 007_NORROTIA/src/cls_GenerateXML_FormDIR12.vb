@@ -658,10 +658,9 @@ Public Class cls_GenerateXML_FormDIR12
         intTotal = 0
         If Not dsData Is Nothing Then
             If Not dsData.Tables(Tbl_DIR12Appointment) Is Nothing Then
-                ' The block opens as soon as the appointment table exists, before it is known
-                ' whether any row matches this form.
-                xmlData.Append(Xml_AppointmentStart)
+                ' The block opens only when at least one appointment row matches this form.
                 Dim drAppointment As DataRow() = dsData.Tables(Tbl_DIR12Appointment).Select(K_WhereAppointmentFormID & intFormID)
+                If drAppointment.Length > 0 Then xmlData.Append(Xml_AppointmentStart)
                 For Each dr As DataRow In drAppointment
                     ' Every item begins with the same five start constants. The placeholder item
                     ' below repeats them, so changes to the item wrapper must be made in both
@@ -881,7 +880,7 @@ Public Class cls_GenerateXML_FormDIR12
                     intTotal = intTotal + 1
                     xmlData.Append(Xml_ItemEnd)
                 Next
-                xmlData.Append(Xml_AppointmentEnd)
+                If intTotal > 0 Then xmlData.Append(Xml_AppointmentEnd)
             End If
         End If
         ' Reached with intTotal 0 when the appointment table is missing or has no rows for this
@@ -955,11 +954,11 @@ Public Class cls_GenerateXML_FormDIR12
         Dim intTotal As Integer = 0
         If Not dsData Is Nothing Then
             If Not dsData.Tables(Tbl_DIR12Cessation) Is Nothing Then
-                xmlData.Append(Xml_CessationStart)
                 ' Rows are filtered with K_WhereCessationFormID and intFormID, the same filter
                 ' GetValue uses for the cessation count, so the count and the number of items
                 ' agree.
                 Dim drCessation As DataRow() = dsData.Tables(Tbl_DIR12Cessation).Select(K_WhereCessationFormID & intFormID)
+                If drCessation.Length > 0 Then xmlData.Append(Xml_CessationStart)
                 For Each dr As DataRow In drCessation
                     xmlData.Append(Xml_ItemStart1)
                     xmlData.Append(Xml_ItemStart2)
@@ -1386,7 +1385,7 @@ Public Class cls_GenerateXML_FormDIR12
                     intTotal = intTotal + 1
                     xmlData.Append(Xml_ItemEnd)
                 Next
-                xmlData.Append(Xml_CessationEnd)
+                If intTotal > 0 Then xmlData.Append(Xml_CessationEnd)
             End If
         End If
         ' Reached when the cessation table is missing or has no rows for this form. The
