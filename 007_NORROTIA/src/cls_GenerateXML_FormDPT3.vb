@@ -119,7 +119,7 @@ Public Class cls_GenerateXML_FormDPT3
             Case ADRID.Trim.ToLower
                 If Not zsp Is Nothing Then
                     If Not zsp.Tables(MasterCodeTable) Is Nothing Then
-                        If Not zsp.Tables(MasterTable_ADR) Is Nothing Then
+                        If Not zsp.Tables(MasterTable_ADR) Is Nothing AndAlso zsp.Tables(MasterCodeTable).Rows.Count > 0 Then
                             drs = zsp.Tables(MasterTable_ADR).Select(ADRID_ & zsp.Tables(MasterCodeTable).Rows(0).Item(ACXBRLName.ADR_ID))
                             If drs.Length > 0 Then
                                 DataValue = CheckNullString(drs(0).Item(ACXBRLName.AddressCode))
@@ -138,7 +138,7 @@ Public Class cls_GenerateXML_FormDPT3
             Case add.Trim.ToLower
                 If Not zsp Is Nothing Then
                     If Not zsp.Tables(MasterCodeTable) Is Nothing Then
-                        If Not zsp.Tables(MasterTable_ADR) Is Nothing Then
+                        If Not zsp.Tables(MasterTable_ADR) Is Nothing AndAlso zsp.Tables(MasterCodeTable).Rows.Count > 0 Then
                             drs = zsp.Tables(MasterTable_ADR).Select(ADRID_ & zsp.Tables(MasterCodeTable).Rows(0).Item(ACXBRLName.ADR_ID))
                             If drs.Length > 0 Then
                                 If CheckNullString(drs(0).Item(ACXBRLName.Address1)).Trim.Length > 0 Then
@@ -308,13 +308,13 @@ Public Class cls_GenerateXML_FormDPT3
                 ' over the DecimalFormat output.
                 If DataNameID = SectionMasterID Then
                     drs = zsp.Tables(MasterTableName_XmlName).Select(DataNameID_ & DataNameID & FilterSuffix)
-                    If DataType = CTypeDecimal Then
+                    If DataType = CTypeDecimal AndAlso drs.Length > 0 Then
                         DataValue = CStr(CheckNull(drs(0).Item(ACXBRLName.Value_Decimal), DataType_String))
                     End If
                 End If
                 If DataNameID = TermsID Then
                     drs = zsp.Tables(MasterTableName_XmlName).Select(DataNameID_ & DataNameID & FilterSuffix)
-                    If DataType = CTypeDecimal Then
+                    If DataType = CTypeDecimal AndAlso drs.Length > 0 Then
                         DataValue = CStr(CheckNull(drs(0).Item(ACXBRLName.Value_Decimal), DataType_String))
                     End If
                 End If
@@ -360,9 +360,9 @@ Public Class cls_GenerateXML_FormDPT3
                         If CheckNull(dr.Item(ACXBRLName.IsXBRLField), DataType_Integer) = 0 Then
                             zsq.Append(CheckNull(CheckNullString(dr.Item(ACXBRLName.DataNameID))))
                         ElseIf CheckNull(dr.Item(ACXBRLName.IsXBRLField), DataType_Integer) = 1 Then
-                            zsq.Append(CheckNull(zsu(CheckNullString(dr.Item(ACXBRLName.DataName)), CheckNullString(dr.Item(ACXBRLName.DataNameID)), CInt(CheckNull(dr.Item(ACXBRLName.FieldType), DataType_Integer)))))
+                            zsq.Append(CheckNull(System.Security.SecurityElement.Escape(zsu(CheckNullString(dr.Item(ACXBRLName.DataName)), CheckNullString(dr.Item(ACXBRLName.DataNameID)), CInt(CheckNull(dr.Item(ACXBRLName.FieldType), DataType_Integer))))))
                         ElseIf CheckNull(dr.Item(ACXBRLName.IsXBRLField), DataType_Integer) = 2 Then
-                            zsq.Append(CheckNull(zsu(CheckNullString(dr.Item(ACXBRLName.DataNameID)))))
+                            zsq.Append(CheckNull(System.Security.SecurityElement.Escape(zsu(CheckNullString(dr.Item(ACXBRLName.DataNameID))))))
                         End If
                         ' The end tag for a value row is finished with cl, the same text that ends
                         ' the opening tag.
