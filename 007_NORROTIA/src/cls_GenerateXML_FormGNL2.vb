@@ -167,7 +167,7 @@ Public Class cls_GenerateXML_FormGNL2
             Case cls_FormGNL2.C_PopulationRatio.Trim.ToLower
                 If Not Me.m_GetPrintADTDT Is Nothing Then
                     If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_GNL2) Is Nothing Then
-                        If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_Adress) Is Nothing Then
+                        If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_Adress) Is Nothing AndAlso Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_GNL2).Rows.Count > 0 Then
                             ' The id is concatenated into the filter text unquoted, so it is
                             ' compared as a number; for id 42 the filter is A1=42, and only the
                             ' first matching row is used.
@@ -207,7 +207,7 @@ Public Class cls_GenerateXML_FormGNL2
             Case cls_FormGNL2.C_ContactPsn.Trim.ToLower
                 If Not Me.m_GetPrintADTDT Is Nothing Then
                     If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_GNL2) Is Nothing Then
-                        If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_AdressContact) Is Nothing Then
+                        If Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_AdressContact) Is Nothing AndAlso Not Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_Adress) Is Nothing AndAlso Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_GNL2).Rows.Count > 0 Then
                             drwOBJ = Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_Adress).Select("A1=" & Me.m_GetPrintADTDT.Tables(cls_FormGNL2.C_Tbl_GNL2).Rows(0).Item(cls_FormGNL2.C_OrgAdrId))
                             If drwOBJ.Length > 0 Then
                                 ' The C_DgtCntPsnID column is used when it is non-empty; otherwise
@@ -344,7 +344,8 @@ Public Class cls_GenerateXML_FormGNL2
 
                         ' C_Value_Txt writes the row's Expression as it stands, C_Value_DoN reads
                         ' the keyed Oth value, and C_Value_Fact reads a computed company value.
-                        ' None of these values is escaped before it is appended.
+                        ' The two looked-up values are escaped before they are appended; the
+                        ' Expression is not.
                         If CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_Txt Then
                             m_xmlStr.Append(CommonEN.ea.vxv(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))
 
@@ -352,13 +353,13 @@ Public Class cls_GenerateXML_FormGNL2
 
                             ' For a keyed lookup, C_Appl_On names the table, Expression is the key
                             ' and C_ReftTypVal chooses number, text or month/yes-no formatting.
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer)))))
 
                         ElseIf CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_Fact Then
 
                             ' Here the row's Expression is used as the sector name for the
                             ' one-argument overload.
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))))
 
                         End If
                         ' The closing part reuses the trimmed name, so it always matches the
@@ -408,9 +409,9 @@ Public Class cls_GenerateXML_FormGNL2
                             m_xmlStr.Append(CommonEN.ea.vxv(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))
 
                         ElseIf CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_DoN Then
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer)))))
                         ElseIf CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_Fact Then
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))))
                         End If
                         m_xmlStr.Append(cls_FormGNL2.C_EndTag & CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Name)).Trim & cls_FormGNL2.C_ChevronRight)
                     End If
@@ -455,9 +456,9 @@ Public Class cls_GenerateXML_FormGNL2
                             m_xmlStr.Append(CommonEN.ea.vxv(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))
 
                         ElseIf CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_DoN Then
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Appl_On)), CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)), CType(CommonEN.ea.vxv(dr(cls_FormGNL2.C_ReftTypVal), cls_FormGNL2.C_NullValue), Integer)))))
                         ElseIf CommonEN.ea.vxv(dr(cls_FormGNL2.C_TypVal), cls_FormGNL2.C_NullValue) = cls_FormGNL2.C_Value_Fact Then
-                            m_xmlStr.Append(CommonEN.ea.vxv(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression)))))
+                            m_xmlStr.Append(CommonEN.ea.vxv(System.Security.SecurityElement.Escape(fn_GetDataFromFormGNL2(CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Expression))))))
                         End If
                         m_xmlStr.Append(cls_FormGNL2.C_EndTag & CommonEN.ea.ValueOrNull(dr(cls_FormGNL2.C_Name)).Trim & cls_FormGNL2.C_ChevronRight)
                     End If
