@@ -164,7 +164,7 @@ Public Class cls_GenerateXML_FormGNL3
             Case XMLDataType.CompletiorAddress.Trim.ToLower
                 If Not dstFormGNL3XML_Data Is Nothing Then
                     If Not dstFormGNL3XML_Data.Tables(TN_FormGNL3_TotalCompletior) Is Nothing Then
-                        If Not dstFormGNL3XML_Data.Tables(TN_CompanyAddress) Is Nothing Then
+                        If Not dstFormGNL3XML_Data.Tables(TN_CompanyAddress) Is Nothing AndAlso dstFormGNL3XML_Data.Tables(TN_FormGNL3_TotalCompletior).Rows.Count > 0 Then
                             ' The address key comes from the first completior row and is
                             ' concatenated straight into the Select filter. Only the first
                             ' matching address row is used.
@@ -204,7 +204,7 @@ Public Class cls_GenerateXML_FormGNL3
             Case XMLDataType.CompletiorEmail.Trim.ToLower
                 If Not dstFormGNL3XML_Data Is Nothing Then
                     If Not dstFormGNL3XML_Data.Tables(TN_FormGNL3_TotalCompletior) Is Nothing Then
-                        If Not dstFormGNL3XML_Data.Tables(TN_CompanyAddress) Is Nothing Then
+                        If Not dstFormGNL3XML_Data.Tables(TN_CompanyAddress) Is Nothing AndAlso dstFormGNL3XML_Data.Tables(TN_FormGNL3_TotalCompletior).Rows.Count > 0 Then
                             Dim drAddress As DataRow() = dstFormGNL3XML_Data.Tables(TN_CompanyAddress).Select(Filter_AddressID & dstFormGNL3XML_Data.Tables(TN_FormGNL3_TotalCompletior).Rows(0).Item(XMLDataType.AddressID))
                             If drAddress.Length > 0 Then
                                 ' Unlike the neighbouring cases, the email is returned without
@@ -481,8 +481,8 @@ Public Class cls_GenerateXML_FormGNL3
     Private Sub GenerateXML_FormGNL3_Completion()
         Dim intListCount As Integer
         ' These strings carry the residential address, state, country, phone and fax forward to
-        ' the service-address tags of the same block. They are declared outside the loop and are
-        ' overwritten only when a lookup succeeds.
+        ' the service-address tags of the same block. They are declared outside the loop, cleared
+        ' at the start of each block and set only when a lookup succeeds.
         Dim strAddress3 As String = "", strCountry As String = "", strFax As String = "", strAddress1 As String = "", strAddress2 As String = ""
         Dim strICNo As String, strCountryName As String
         Dim strPostCode As String = "", strStateCode As String = "", strPhone As String = ""
@@ -511,6 +511,15 @@ Public Class cls_GenerateXML_FormGNL3
                     ' Cleared so that an unknown designation in one block does not set Other
                     ' Designation in the next.
                     strCompletion = ""
+                    strICNo = ""
+                    strAddress1 = ""
+                    strAddress2 = ""
+                    strAddress3 = ""
+                    strStateCode = ""
+                    strCountry = ""
+                    strPostCode = ""
+                    strPhone = ""
+                    strFax = ""
 
                     ' The block opens with the numbered Row_Dedi_Pagenotation tag whose content is
                     ' the new or update marker, closed by Tag_Type_End.
@@ -1112,8 +1121,8 @@ Public Class cls_GenerateXML_FormGNL3
 
                     sbGenXML.Append(Tag_SvcCountryCode_Start & intListCount & End_Dedi)
                     ' With the flag set, the residential address chain is walked again to write
-                    ' the master's CountryCode. Without it, the raw SvcCountry value from the
-                    ' officer row is written as text.
+                    ' the master's CountryCode. Without it, the officer row's SvcCountry ID is
+                    ' converted to its country code with GetCountryCode.
                     If ChkDBNull(dr.Item(XMLDataType.SameAddress), DBType_Num) = Flag_Yes Then
                         If Not dstFormGNL3XML_Data.Tables(TN_FormGNL3_DtlCurMember) Is Nothing Then
                             If dstFormGNL3XML_Data.Tables(TN_FormGNL3_DtlCurMember).Rows.Count > 0 Then
@@ -1145,7 +1154,7 @@ Public Class cls_GenerateXML_FormGNL3
                             End If
                         End If
                     Else
-                        sbGenXML.Append(ConXMLText(CStr(ChkDBNull(dr.Item(XMLDataType.SvcCountry), DBType_Str))))
+                        sbGenXML.Append(ConXMLText(GetCountryCode(CInt(ChkDBNull(dr.Item(XMLDataType.SvcCountry), DBType_Num))).Trim))
                     End If
                     sbGenXML.Append(Tag_SvcCountryCode_End & intListCount & End_Dedi)
 
