@@ -78,9 +78,7 @@ Partial Class cls_GenerateXML_FormINC22
         Public Shared Trim As Object
     End Class
     Friend cnst_str_TDS_NAME_VAL As Object
-    Friend NotInheritable Class cnst_str_Premises_Name
-        Public Shared Trim As Object
-    End Class
+    Friend cnst_str_Premises_Name As Object
     Friend NotInheritable Class cnst_str_Address_of_the_place_property
         Public Shared Trim As Object
     End Class

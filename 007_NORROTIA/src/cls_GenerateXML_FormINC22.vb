@@ -150,9 +150,9 @@ Public Class cls_GenerateXML_FormINC22
                 If Not lds_Report Is Nothing Then
                     If lds_Report.Tables(cnst_Tab_Form18) IsNot Nothing Then
                         If lds_Report.Tables(cnst_Tab_Form18).Rows.Count > 0 Then
-                            ' Reads the Road_Street_PO_Area_Location column of the first Form18
+                            ' Reads the Premises_Name column of the first Form18
                             ' row.
-                            lstr_Value = fCommon_ConvertToString(lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_Road_Street_PO_Area_Location)).Trim
+                            lstr_Value = fCommon_ConvertToString(lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_Premises_Name)).Trim
                         End If
                     End If
                 End If
@@ -169,7 +169,7 @@ Public Class cls_GenerateXML_FormINC22
                                     ' The key is placed inside single quotes in a DataTable.Select
                                     ' expression, so it must match the stored field code exactly
                                     ' after trimming.
-                                    lDr = lds_Master.Tables(cnst_Tab_AddressMaster).Select("FIELDCODE_242185='" & fCommon_ConvertToString(lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_Road_Street_PO_Area_Location)).Trim & "'")
+                                    lDr = lds_Master.Tables(cnst_Tab_AddressMaster).Select("FIELDCODE_242185='" & fCommon_ConvertToString(lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_Road_Street_PO_Area_Location)).Trim.Replace("'", "''") & "'")
                                     If lDr.Length > 0 Then
                                         lstr_Value = CStr(fCommon_ConvertValue(lDr(0).Item(cnst_str_FieldType_271), cnst_DataType_String))
                                     End If
@@ -182,7 +182,7 @@ Public Class cls_GenerateXML_FormINC22
             Case cnst_str_Address_of_the_place_property_pin_code.Trim.ToLower
                 If Not lds_Report Is Nothing Then 'Pin code
                     If lds_Report.Tables(cnst_Tab_Form18) IsNot Nothing Then
-                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing Then
+                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing AndAlso lds_Report.Tables(cnst_Tab_Form18).Rows.Count > 0 Then
                             ' The filter is the cnst_Filter_AddressID prefix followed by the
                             ' header row's AddressID. The first matching address row supplies the
                             ' pin code.
@@ -201,7 +201,7 @@ Public Class cls_GenerateXML_FormINC22
             Case cnst_str_Complete_Address.Trim.ToLower
                 If Not lds_Report Is Nothing Then
                     If lds_Report.Tables(cnst_Tab_Form18) IsNot Nothing Then
-                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing Then
+                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing AndAlso lds_Report.Tables(cnst_Tab_Form18).Rows.Count > 0 Then
                             lDr = lds_Report.Tables(cnst_Tab_Address).Select(cnst_Filter_AddressID & lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_AddressID))
                             If lDr.Length > 0 Then
                                 If fCommon_ConvertToString(lDr(0).Item(cnst_str_AddressLine1)).Trim.Length > 0 Then
@@ -237,7 +237,7 @@ Public Class cls_GenerateXML_FormINC22
             Case cnst_str_State_Name.Trim.ToLower
                 If Not lds_Report Is Nothing Then
                     If lds_Report.Tables(cnst_Tab_Form18) IsNot Nothing Then
-                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing Then
+                        If lds_Report.Tables(cnst_Tab_Address) IsNot Nothing AndAlso lds_Report.Tables(cnst_Tab_Form18).Rows.Count > 0 Then
                             lDr = lds_Report.Tables(cnst_Tab_Address).Select(cnst_Filter_AddressID & lds_Report.Tables(cnst_Tab_Form18).Rows(0).Item(cnst_str_AddressID))
                             If lDr.Length > 0 Then
                                 lstr_Value = fCommon_GetStateName(CInt(fCommon_ConvertValue(lDr(0).Item(cnst_str_StateID), cnst_DataType_Integer))).Trim
@@ -552,9 +552,9 @@ Public Class cls_GenerateXML_FormINC22
                         ElseIf valueInt = 6 Then
                             If fCommon_ConvertValue(drs(0).Item("VALUE_38009"), cnst_DataType_Integer) > 0 Then
                                 ' In .NET format strings "/" is the culture's date separator, so
-                                ' this text follows the current thread culture rather than always
-                                ' using slashes.
-                                lstr_Value = WebControlCS.UtilHelper.NumberToDate(CDec(fCommon_ConvertValue(drs(0).Item("VALUE_38009"), cnst_DataType_Decimal))).ToString("dd/MM/yyyy")
+                                ' the invariant culture is used to keep slashes whatever the
+                                ' thread culture.
+                                lstr_Value = WebControlCS.UtilHelper.NumberToDate(CDec(fCommon_ConvertValue(drs(0).Item("VALUE_38009"), cnst_DataType_Decimal))).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                             End If
                         End If
                     End If
