@@ -188,7 +188,7 @@ Public Class cls_GenerateXML_FormMGT14
                 End If
             Case FormMgt_Tab.Mgt_1.Address_1.Trim.ToLower
                 If Not ds_Form Is Nothing Then
-                    If Not ds_Form.Tables(tbl_Mgt.E_COP) Is Nothing Then
+                    If Not ds_Form.Tables(tbl_Mgt.E_COP) Is Nothing AndAlso ds_Form.Tables(tbl_Mgt.E_COP).Rows.Count > 0 Then
                         If Not ds_Form.Tables(tbl_Mgt.E_COMP) Is Nothing Then
                             ' The company is found through the company id on the first COP row.
                             ' Here the company rows come from the form dataset, not the layout
@@ -223,7 +223,7 @@ Public Class cls_GenerateXML_FormMGT14
                 End If
             Case FormMgt_Tab.Mgt_1.Address_2.Trim.ToLower
                 If Not ds_Form Is Nothing Then
-                    If Not ds_Form.Tables(tbl_Mgt.E_COP) Is Nothing Then
+                    If Not ds_Form.Tables(tbl_Mgt.E_COP) Is Nothing AndAlso ds_Form.Tables(tbl_Mgt.E_COP).Rows.Count > 0 Then
                         If Not ds_Form.Tables(tbl_Mgt.E_COMP) Is Nothing Then
                             Dim folders() As DataRow = ds_Form.Tables(tbl_Mgt.E_COMP).Select(tbl_Mgt.E_COMP_ID & " = " & ds_Form.Tables(tbl_Mgt.E_COP).Rows(0).Item(tbl_Mgt.E_COMP_ID))
                             If folders.Length > 0 Then
