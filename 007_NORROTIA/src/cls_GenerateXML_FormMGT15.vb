@@ -135,7 +135,7 @@ Public Class cls_GenerateXML_FormMGT15
             Case mdsEntity.Nationality.Trim.ToLower
                 If Not mds_Form_MGT15 Is Nothing Then
                     If Not mds_Form_MGT15.Tables(BeanMgt15) Is Nothing Then
-                        If Not mds_Form_MGT15.Tables(Beanmgt15Shareholder) Is Nothing Then
+                        If Not mds_Form_MGT15.Tables(Beanmgt15Shareholder) Is Nothing AndAlso mds_Form_MGT15.Tables(BeanMgt15).Rows.Count > 0 Then
                             aDataRow = mds_Form_MGT15.Tables(Beanmgt15Shareholder).Select(con_RowId & mds_Form_MGT15.Tables(BeanMgt15).Rows(0).Item(mdsEntity.HeaderID))
                             If aDataRow.Length > 0 Then
                                 getValue = str(aDataRow(0).Item(mdsEntity.Nationality))
@@ -154,7 +154,7 @@ Public Class cls_GenerateXML_FormMGT15
             ' con_Comma, the CityMasCode lookup, con_Comma, the postcode, con_WhiteSpace, City.
             Case mdsEntity.Street.Trim.ToLower
                 If Not mds_Form_MGT15 Is Nothing Then
-                    If Not mds_Form_MGT15.Tables(BeanMgt15) Is Nothing AndAlso Not mds_Form_MGT15.Tables(Beanmgt15Shareholder) Is Nothing Then
+                    If Not mds_Form_MGT15.Tables(BeanMgt15) Is Nothing AndAlso Not mds_Form_MGT15.Tables(Beanmgt15Shareholder) Is Nothing AndAlso mds_Form_MGT15.Tables(BeanMgt15).Rows.Count > 0 Then
                         aDataRow2 = mds_Form_MGT15.Tables(Beanmgt15Shareholder).Select(con_RowId & mds_Form_MGT15.Tables(BeanMgt15).Rows(0).Item(mdsEntity.HeaderID))
                         If aDataRow2.Length > 0 Then
                             If str(aDataRow2(0).Item(mdsEntity.Street)).Trim().Length > 0 Then
@@ -363,10 +363,10 @@ Public Class cls_GenerateXML_FormMGT15
                             ' DataTypeMasCode goes through convertvt with con_DBNull_Int before
                             ' CInt, so a blank type code reaches getValue as that default and,
                             ' unless it equals a handled type, produces empty content.
-                            mssStringBuilder.Append(convertvt(getValue(str(aDataRow(mdsEntity.TableName)), str(aDataRow(mdsEntity.DataMapFieldID)), CInt(convertvt(aDataRow(mdsEntity.DataTypeMasCode), con_DBNull_Int)))))
+                            mssStringBuilder.Append(convertvt(System.Security.SecurityElement.Escape(getValue(str(aDataRow(mdsEntity.TableName)), str(aDataRow(mdsEntity.DataMapFieldID)), CInt(convertvt(aDataRow(mdsEntity.DataTypeMasCode), con_DBNull_Int))))))
                         ElseIf convertvt(aDataRow(mdsEntity.FillDataType), con_DBNull_Int) = con_Datatype_SystemLookup Then
 
-                            mssStringBuilder.Append(convertvt(getValue(str(aDataRow(mdsEntity.DataMapFieldID))))) 'append ตัวแปร @ 20130510
+                            mssStringBuilder.Append(convertvt(System.Security.SecurityElement.Escape(getValue(str(aDataRow(mdsEntity.DataMapFieldID)))))) 'append ตัวแปร @ 20130510
                         End If
                         ' A data row closes with con_Element_Tag_end, while a separate end row
                         ' closes with con_Element_Close_end.
