@@ -544,14 +544,14 @@ Partial Public Class cls_GenerateXML_FormMGT7
                             .Append("<tfa1:Element>")
                             .Append("<MemberName>CompEmployee" & i & "</MemberName>")
                             ' Chr(34) writes the double quotes around the Scheme attribute value.
-                            ' Field values are concatenated into the markup as they come from
-                            ' aisVal.
-                            .Append("<tfa1:identifier Scheme=" & Chr(34) & "db.acc.go.th/uid" & Chr(34) & ">" & aisVal(Me.zuj(AcbisArr(dr(_company_president_id))).Trim) & "</tfa1:identifier>")
-                            .Append("<tfa1:name>" & aisVal(AcbisArr(dr(_company_president_id)).Trim) & "</tfa1:name>")
+                            ' Field values from aisVal are XML-escaped before being concatenated
+                            ' into the markup.
+                            .Append("<tfa1:identifier Scheme=" & Chr(34) & "db.acc.go.th/uid" & Chr(34) & ">" & System.Security.SecurityElement.Escape(aisVal(Me.zuj(AcbisArr(dr(_company_president_id))).Trim)) & "</tfa1:identifier>")
+                            .Append("<tfa1:name>" & System.Security.SecurityElement.Escape(aisVal(AcbisArr(dr(_company_president_name)).Trim)) & "</tfa1:name>")
                             'position
-                            .Append("<tfa1:position Scheme=" & Chr(34) & "db.acc.go.th/position" & Chr(34) & ">" & aisVal(Me.zui(AcbisArr(dr(_company_president_position))).Trim) & "</tfa1:position>")
-                            .Append("<tfa1:dateOfFirstAppointment>" & aisVal(AcbisArr(dr(_company_president_position)).Trim) & "</tfa1:dateOfFirstAppointment>")
-                            .Append("<tfa1:dateOfLatestAppointment>" & aisVal(AcbisArr(dr(_company_president_appoint)).Trim) & "</tfa1:dateOfLatestAppointment>")
+                            .Append("<tfa1:position Scheme=" & Chr(34) & "db.acc.go.th/position" & Chr(34) & ">" & System.Security.SecurityElement.Escape(aisVal(Me.zui(AcbisArr(dr(_company_president_position))).Trim)) & "</tfa1:position>")
+                            .Append("<tfa1:dateOfFirstAppointment>" & System.Security.SecurityElement.Escape(aisVal(AcbisArr(dr(_company_president_position)).Trim)) & "</tfa1:dateOfFirstAppointment>")
+                            .Append("<tfa1:dateOfLatestAppointment>" & System.Security.SecurityElement.Escape(aisVal(AcbisArr(dr(_company_president_appoint)).Trim)) & "</tfa1:dateOfLatestAppointment>")
                             .Append("</tfa1:Element>")
                             .Append("<tfa1:Element>")
                             .Append("</tfa1:Element>")
