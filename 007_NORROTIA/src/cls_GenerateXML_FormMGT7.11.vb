@@ -27,6 +27,9 @@ Partial Public Class cls_GenerateXML_FormMGT7
     ''' that is not present.
     ''' </summary>
     Private ds As Data.DataSet
+    ' Closing tags for StartIGGRP and StartPayeeGRP (stand-ins, like those in GapsP2).
+    Private Const EndIGGRP As String = ""
+    Private Const EndPayeeGRP As String = ""
 
 
     ''' <summary>
@@ -72,6 +75,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
             sbXMLforMGT7.Append(StartPayeeISIN & FormatXMLValue(ConvertNothingToStr(objRows.Item(PayeeISIN)).Trim) & strEndPayeeISIN)
             sbXMLforMGT7.Append(StartPANInternal & FormatXMLValue(ConvertNothingToStr(objRows.Item(panInternal)).Trim) & strEndPANInternal)
             sbXMLforMGT7.Append(StartPANForeign & FormatXMLValue(ConvertNothingToStr(objRows.Item(load_panforeign)).Trim) & strEndPANForeign)
+            sbXMLforMGT7.Append(EndIGGRP)
 
             ' Closes the row wrapper with EndIsin, EndIsinGRP, EndCompNameGRP and EndGRP, in that
             ' order.
@@ -294,6 +298,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
             sbXMLforMGT7.Append(EndCompNameGRP)
             sbXMLforMGT7.Append(EndGRP)
         Next
+        sbXMLforMGT7.Append(EndPayeeGRP)
         sbXMLforMGT7.Append(EndPB2)
     End Sub
 
