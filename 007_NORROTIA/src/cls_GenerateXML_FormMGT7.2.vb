@@ -55,7 +55,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                         vSb = msBuilder.Append("" & CheckValue(NullToString(vRow.Item(ELE3_7_3_MALE)).Trim()) & "")
 
                         If CheckValue(vRow.Item(ELE3_7_3_TOTAL), "") > 0 Then
-                            vSb = msBuilder.Append("" & WebControlCS.UtilHelper.NumberToDate(NullToString(vRow.Item(ELE3_7_3_TOTAL)).Trim()).ToString(UtilFormatData.FORMATTYPE18) & "")
+                            vSb = msBuilder.Append("" & Val(CheckValue(vRow.Item(ELE3_7_3_TOTAL), "")).ToString(UtilFormatData.FORMATTYPE18) & "")
                         Else
                             vSb = msBuilder.Append("")
                         End If
