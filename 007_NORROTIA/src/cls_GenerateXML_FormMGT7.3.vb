@@ -188,7 +188,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                      Select Item1 = r1.Field(Of String)("91"), Item2 = r2.Field(Of String)("93"), Item3 = r2.Field(Of String)("94"), Item4 = r2.Field(Of String)("95"), ID = r2.Item("6")
 
 
-                    If dtQuery IsNot Nothing Then
+                    If dtQuery IsNot Nothing AndAlso dtQuery.Any() Then
 
                         sb.Append("<continuation_sheet_12>")
 
@@ -221,7 +221,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
 
                             ' Columns 93, 94 and 95 are joined into one string, and only the ends
                             ' of the result are trimmed.
-                            sb.Append("<totalDepsloans_i value=""" & Trim(CStr(cust.Item2) & CStr(cust.Item3) & CStr(cust.Item4)) & """/>")
+                            sb.Append("<totalDepsloans_i value=""" & System.Security.SecurityElement.Escape(Trim(CStr(cust.Item2) & CStr(cust.Item3) & CStr(cust.Item4))) & """/>")
                             sb.Append("<totalDepsloans_ii value=""" & total & """/>")
                             sb.Append("<totalDepsloans_iii value=""" & cur & """/>")
                             ' The percentage is rounded to a whole number before fstring receives
