@@ -222,7 +222,7 @@ lvl1arc_intgbl_bih:
                                 zte.Append("<Component uk-gaap-pt:ComponentAdditionsAcquisitionsFromThirdParties=" & Chr(34) + conv(rows("CLOS_GC_SALE_PURC_PPE")).Trim + Chr(34) & ">")
                                 zte.Append("<uk-gaap-pt:Guid>" & rows("estid") & "</uk-gaap-pt:Guid>")
                                 zte.Append("<uk-gaap-pt:NameOfAsset>" & addEscapeInXBRL(conv(rows("ESTABLISHMENT_NAME")).Trim) & "</uk-gaap-pt:NameOfAsset>")
-                                zte.Append("<uk-gaap-pt:TypeOfAsset>" & Chr(34) + addEscapeInXBRL(conv(rows("PPETYPEID_TEXT")).Trim) & "</uk-gaap-pt:TypeOfAsset>")
+                                zte.Append("<uk-gaap-pt:TypeOfAsset>" & addEscapeInXBRL(conv(rows("PPETYPEID_TEXT")).Trim) & "</uk-gaap-pt:TypeOfAsset>")
                                 zte.Append("<uk-gaap-pt:RevaluationMethodology contextRef=" + Chr(34) + "I-Eoy" + Chr(34) + " unitRef=" + Chr(34) + " GBP" + Chr(34) + " decimals=" + Chr(34) + "INF" + Chr(34) + ">" & addEscapeInXBRL(conv(rows("CLOS_CY")).Trim) & "</uk-gaap-pt:RevaluationMethodology>")
                                 zte.Append("|<uk-gaap-pt:ComponentAdditionsInternalDevelopment contextRef=" + Chr(34) + "I-Eoy" + Chr(34) + ">" & addEscapeInXBRL(conv(rows("CLOS_GC_PPE")).Trim) & "</uk-gaap-pt:ComponentAdditionsInternalDevelopment>")
                                 zte.Append("</Component>")
