@@ -96,7 +96,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                         ' Reads the same first-row Anrede value again, this time as a number. CDec
                         ' throws if the value can't be converted to Decimal, so that column must
                         ' hold numeric text here.
-                        If Me.dsMGT7.Tables(conTables_tbl_mgt7_B_006_).Rows.Count > 0 Then
+                        If Not Me.dsMGT7.Tables(conTables_tbl_mgt7_B_006_) Is Nothing AndAlso Me.dsMGT7.Tables(conTables_tbl_mgt7_B_006_).Rows.Count > 0 Then
                             ResDate = Me.dsMGT7.Tables(conTables_tbl_mgt7_B_006_).Select("")
                             If ResDate.Length > 0 Then
                                 decDate = CDec(NN(ResDate(0).Item("Anrede"), ""))
