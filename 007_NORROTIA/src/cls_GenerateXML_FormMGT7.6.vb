@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 Imports W23AC.BLL
 Imports Brasatia.Web.WebUtil23AC
 
@@ -38,7 +39,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
     ''' <summary>
     ''' Writes the Income Head-Note rows: one row per matching report entry, adding each amount to
     ''' the class-level totals; when the table exists but has no matching entries, it writes the
-    ''' current totals in currency format; whenever no row was written, it ends with an empty
+    ''' current totals as invariant-culture numbers; whenever no row was written, it ends with an empty
     ''' placeholder row and a closing tag.
     ''' </summary>
     Private Sub XBRL_3_6_1_1_Note()
@@ -81,22 +82,22 @@ Partial Public Class cls_GenerateXML_FormMGT7
                         dblAmount4 = dblAmount4 + GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), "")))
                         dblAmount5 = dblAmount5 + GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), "")))
 
-                        ' Amounts are converted to text with the default Double formatting, which
-                        ' follows the current culture's decimal separator.
-                        xmlstr.Append("" & GetAmountValue("D", "Particulars", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))) & "")
-                        ' "C2" formats with the current culture's currency symbol and two
-                        ' decimals; under an en-US culture, 1234.5 becomes $1,234.50.
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("C2") & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("C2") & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("C2") & "")
-                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("C2") & "")
+                        ' Amounts are converted to text with the invariant culture, so the decimal
+                        ' separator is always a period.
+                        xmlstr.Append("" & GetAmountValue("D", "Particulars", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString(CultureInfo.InvariantCulture) & "")
+                        ' "F2" formats with two decimals and no currency symbol or group
+                        ' separators; under the invariant culture, 1234.5 becomes 1234.50.
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("F2", CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("F2", CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("F2", CultureInfo.InvariantCulture) & "")
+                        xmlstr.Append("" & GetAmountValue("D", "", 0, CInt(getValueVariable(h(""), ""))).ToString("F2", CultureInfo.InvariantCulture) & "")
 
                         xmlstr.Append("")
                         xmlstr.Append("")
@@ -112,14 +113,14 @@ Partial Public Class cls_GenerateXML_FormMGT7
                     ' Here the table exists but has no matching entries, so the totals are written
                     ' as earlier calls left them; Counter stays 0, so the empty-row block below
                     ' also runs.
-                    xmlstr.Append("" & dbltotalIncome.ToString("C2") & "")
-                    xmlstr.Append("" & DB_SAL_Director.ToString("C2") & "")
-                    xmlstr.Append("" & DB_SAL_Official.ToString("C2") & "")
-                    xmlstr.Append("" & DB_Audit_Head.ToString("C2") & "")
-                    xmlstr.Append("" & DB_Other_Exp.ToString("C2") & "")
-                    xmlstr.Append("" & DB_ExpenditureAbnormalplan.ToString("C2") & "")
-                    xmlstr.Append("" & dbltotalExpenses.ToString("C2") & "")
-                    xmlstr.Append("" & dblTotalNOPAt.ToString("C2") & "")
+                    xmlstr.Append("" & dbltotalIncome.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & DB_SAL_Director.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & DB_SAL_Official.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & DB_Audit_Head.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & DB_Other_Exp.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & DB_ExpenditureAbnormalplan.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & dbltotalExpenses.ToString("F2", CultureInfo.InvariantCulture) & "")
+                    xmlstr.Append("" & dblTotalNOPAt.ToString("F2", CultureInfo.InvariantCulture) & "")
                 End If
             End If
         End If
