@@ -93,7 +93,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
                             End If
                         ElseIf idx = 4 Then
                             If ConvertoNumber(dtRow(0)(cls_GenerateXML_FormMGT7.FIELD_Char1)) > 0 Then
-                                Dim dtPayDate As Date = UtilHelper.NumberToDate(ConvertoNumber(dtRow(0)(cls_GenerateXML_FormMGT7.FIELD_Value)))
+                                Dim dtPayDate As Date = UtilHelper.NumberToDate(ConvertoNumber(dtRow(0)(cls_GenerateXML_FormMGT7.FIELD_Char1)))
                                 StrReturn = dtPayDate.ToString(cls_GenerateXML_FormMGT7.FORMAT_DateTime)
                             End If
                         ElseIf idx = 5 Then
