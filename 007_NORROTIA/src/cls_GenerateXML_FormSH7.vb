@@ -164,11 +164,11 @@ Public Class cls_GenerateXML_FormSH7
         ElseIf ColumnName_Lower = gc_PoRFSH7_Anchor_Bais1_Cliaddr.Trim.ToLower Then
             If Not _FormLine Is Nothing Then
                 If Not _FormLine.Tables(gc_PoR5AnnualMain_Table) Is Nothing Then
-                    If Not _FormLine.Tables(gc_PoR5ShareCompany_Table) Is Nothing Then
+                    If Not _FormLine.Tables(gc_PoR5ShareCompany_Table) Is Nothing AndAlso _FormLine.Tables(gc_PoR5AnnualMain_Table).Rows.Count > 0 Then
                         ' Finds the ShareCompany rows for the client by appending the first
                         ' AnnualMain row's ClientID to the gc_Filter_ClientID text. Rows(0) is
-                        ' read without a row-count check, so this branch expects AnnualMain to
-                        ' hold at least one row. Only the first matching ShareCompany row is used.
+                        ' read only when AnnualMain holds at least one row. Only the first
+                        ' matching ShareCompany row is used.
                         Dim yr_0() As DataRow = _FormLine.Tables(gc_PoR5ShareCompany_Table).Select(gc_Filter_ClientID & _FormLine.Tables(gc_PoR5AnnualMain_Table).Rows(0).Item(gc_ClientID))
                         If yr_0.Length > 0 Then
                             GetDefaultValue = NullToString(yr_0(0).Item(gc_PoRFSH7_Anchor_Bais_Cliaddr))
@@ -179,7 +179,7 @@ Public Class cls_GenerateXML_FormSH7
         ElseIf ColumnName_Lower = gc_PoRFSH7_Anchor_Bais1_City.Trim.ToLower Then
             If Not _FormLine Is Nothing Then
                 If Not _FormLine.Tables(gc_PoR5AnnualMain_Table) Is Nothing Then
-                    If Not _FormLine.Tables(gc_PoR5ShareCompany_Table) Is Nothing Then
+                    If Not _FormLine.Tables(gc_PoR5ShareCompany_Table) Is Nothing AndAlso _FormLine.Tables(gc_PoR5AnnualMain_Table).Rows.Count > 0 Then
                         ' Same client lookup as the branch above; the address text is then
                         ' assembled piece by piece from that one row.
                         Dim yr_0() As DataRow = _FormLine.Tables(gc_PoR5ShareCompany_Table).Select(gc_Filter_ClientID & _FormLine.Tables(gc_PoR5AnnualMain_Table).Rows(0).Item(gc_ClientID))
