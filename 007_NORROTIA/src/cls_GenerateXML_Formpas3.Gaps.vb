@@ -64,6 +64,7 @@ Partial Class cls_GenerateXML_FormPAS3
     Friend gcOthInfoTag2 As Object
     Friend gcOthInfoTag3 As Object
     Friend gcOthInfoTag4 As Object
+    Friend gcOthInfoTag5 As Object
     Friend gcSQLRDB_0E As Object
     Friend gcSQLRDB_0N As Object
     Friend gcSQLRDB_0Y As Object

@@ -188,20 +188,20 @@ Public Class cls_GenerateXML_FormPAS3
                                 ' ROCNo "R9", with the other two blank, give "X1,R9," before the
                                 ' postcode.
                                 If CheckNullStr(dr4(0).Item("NewNRIC")).Trim.Length > 0 Then
-                                    strVal = CheckNullStr(dr4(0).Item("NewNRIC")).Trim & ","
+                                    strVal = System.Security.SecurityElement.Escape(CheckNullStr(dr4(0).Item("NewNRIC")).Trim) & ","
                                 End If
 
                                 If CheckNullStr(dr4(0).Item("OldNRIC")).Trim.Length > 0 Then
-                                    strVal &= CheckNullStr(dr4(0).Item("OldNRIC")).Trim & ","
+                                    strVal &= System.Security.SecurityElement.Escape(CheckNullStr(dr4(0).Item("OldNRIC")).Trim) & ","
                                 End If
 
                                 If CheckNullStr(dr4(0).Item("IsNR")).Trim.Length > 0 Then
-                                    strVal &= CheckNullStr(dr4(0).Item("IsNR")).Trim & ","
+                                    strVal &= System.Security.SecurityElement.Escape(CheckNullStr(dr4(0).Item("IsNR")).Trim) & ","
                                 End If
 
 
                                 If CheckNullStr(dr4(0).Item("ROCNo")).Trim.Length > 0 Then
-                                    strVal &= CheckNullStr(dr4(0).Item("ROCNo")).Trim & ","
+                                    strVal &= System.Security.SecurityElement.Escape(CheckNullStr(dr4(0).Item("ROCNo")).Trim) & ","
                                 End If
 
                                 ' Postcode and state are always added, even when blank: both go
@@ -210,7 +210,7 @@ Public Class cls_GenerateXML_FormPAS3
                                 ' comma, and the country ends the string.
                                 strVal &= FormatZipCode(CInt(CheckNull(dr4(0).Item("PostCode"), gcSQLRDB_INT_TYPE))).Trim & ","
                                 strVal &= FormatState(CInt(CheckNull(dr4(0).Item("State_Ctry"), gcSQLRDB_INT_TYPE))).Trim & conXMLSeq
-                                strVal &= CheckNullStr(dr4(0).Item("Country")).Trim
+                                strVal &= System.Security.SecurityElement.Escape(CheckNullStr(dr4(0).Item("Country")).Trim)
                             End If
                         End If
                     End If
@@ -264,7 +264,7 @@ Public Class cls_GenerateXML_FormPAS3
                                         ElseIf CheckNull(dr(0).Item("StringValue"), gcSQLRDB_STR_TYPE) = gcOthInfoCode4 Then
                                             strVal = gcOthInfoTag4
                                         ElseIf CheckNull(dr(0).Item("StringValue"), gcSQLRDB_STR_TYPE) = gcOthInfoCode5 Then
-                                            strVal = gcOthInfoCode1
+                                            strVal = gcOthInfoTag5
                                         ElseIf CheckNull(dr(0).Item("StringValue"), gcSQLRDB_STR_TYPE) = gcOthInfoCode6 Then
                                             strVal = ""
                                         Else
@@ -615,27 +615,27 @@ Public Class cls_GenerateXML_FormPAS3
                     sbXml.Append(GroupStart)
 
                     sbXml.Append(conBusinessCategory)
-                    ' Column values are appended as stored, with no escaping.
-                    sbXml.Append(CheckNullStr(drRow.Item("BusinessCategory")))
+                    ' Column values are appended with XML special characters escaped.
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("BusinessCategory"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gname)
-                    sbXml.Append(CheckNullStr(drRow.Item("name")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("name"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gNewNRIC)
-                    sbXml.Append(CheckNullStr(drRow.Item("NewNRIC")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("NewNRIC"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gOldNRIC)
-                    sbXml.Append(CheckNullStr(drRow.Item("OldNRIC")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("OldNRIC"))))
                     sbXml.Append(conEndTagOnly)
                     sbXml.Append(goca)
-                    sbXml.Append(CheckNullStr(drRow.Item("ROCNo")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("ROCNo"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gIsn)
-                    sbXml.Append(CheckNullStr(drRow.Item("IsNR")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("IsNR"))))
                     sbXml.Append(conEndTagOnly)
 
                     ' The address tags nest inside gAddress, which is closed again just before
@@ -643,11 +643,11 @@ Public Class cls_GenerateXML_FormPAS3
                     sbXml.Append(gAddress)
 
                     sbXml.Append(gAddrLine)
-                    sbXml.Append(CheckNullStr(drRow.Item("address")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("address"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gCityCode)
-                    sbXml.Append(CheckNullStr(drRow.Item("city")))
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("city"))))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gAddrPCode)
@@ -658,7 +658,7 @@ Public Class cls_GenerateXML_FormPAS3
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gAddrCtry)
-                    sbXml.Append(CheckNullStr(drRow.Item("Country")).Trim)
+                    sbXml.Append(System.Security.SecurityElement.Escape(CheckNullStr(drRow.Item("Country")).Trim))
                     sbXml.Append(conEndTagOnly)
 
                     sbXml.Append(gAddrState)
@@ -728,12 +728,12 @@ Public Class cls_GenerateXML_FormPAS3
                                 sbXml.Append(adstart)
 
                                 sbXml.Append(periodfromstart)
-                                ' Both period dates are stored as numbers and always converted
-                                ' through UtilHelper.NumberToDate and gsDateFormatXML. Unlike
-                                ' GetObjValue, there is no check for a zero or null date here.
-                                sbXml.Append(UtilHelper.NumberToDate(CDec(CheckNull(drrow2.Item("fromdate"), gcSQLRDB_NUM_TYPE))).ToString(gsDateFormatXML))
+                                ' Both period dates are stored as numbers and, when positive, converted
+                                ' through UtilHelper.NumberToDate and gsDateFormatXML. As in
+                                ' GetObjValue, a zero or null date leaves the value empty.
+                                sbXml.Append(If(CDec(CheckNull(drrow2.Item("fromdate"), gcSQLRDB_NUM_TYPE)) > 0, UtilHelper.NumberToDate(CDec(CheckNull(drrow2.Item("fromdate"), gcSQLRDB_NUM_TYPE))).ToString(gsDateFormatXML), ""))
                                 sbXml.Append(periodfrom2end)
-                                sbXml.Append(UtilHelper.NumberToDate(CDec(CheckNull(drrow2.Item("todate"), gcSQLRDB_NUM_TYPE))).ToString(gsDateFormatXML))
+                                sbXml.Append(If(CDec(CheckNull(drrow2.Item("todate"), gcSQLRDB_NUM_TYPE)) > 0, UtilHelper.NumberToDate(CDec(CheckNull(drrow2.Item("todate"), gcSQLRDB_NUM_TYPE))).ToString(gsDateFormatXML), ""))
                                 sbXml.Append(periodfromend)
 
                                 ' The six amount columns are written as their raw stored text, in
