@@ -321,7 +321,7 @@ Public Class cls_Generatexml_Form20B
                                 Dim l_add As Object = NvlS(ds.Tables(register_address).Rows(0)("CompanyRegisteredAddress_AddressLine1")).Trim
                                 ' ToUpper makes the "C/O" prefix test case-insensitive, so "c/o
                                 ' Smith" picks cReg_add and any other start picks cCorp_add.
-                                If l_add.ToUpper.Substring(0, 3) = "C/O" Then
+                                If l_add.ToUpper.StartsWith("C/O") Then
                                     GetValue = cReg_add
                                 Else
                                     GetValue = cCorp_add
@@ -351,7 +351,7 @@ Public Class cls_Generatexml_Form20B
             ' column, or which name lookup, they return.
             Case "CompanyRegisteredAddress_State".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             ' The filter is numeric and unquoted. For a city id of 42 it reads
                             ' col_form_citylist_cit_id=42.
@@ -364,7 +364,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "CompanyRegisteredAddress_PIN".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -375,7 +375,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "ReportingPeriod_StartDate".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -386,7 +386,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "ReportingPeriod_EndDate".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -397,7 +397,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "WhetherCompliesWith_ICDSRequirements_Income-TaxAct1961_MoreThanOnePage".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -410,7 +410,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "PId_2019-04-01_I1".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -423,7 +423,7 @@ Public Class cls_Generatexml_Form20B
                 End If
             Case "PId_2020-03-31_I2-I3".Trim.ToLower
                 If ds IsNot Nothing Then
-                    If ds.Tables(register_address) IsNot Nothing Then
+                    If ds.Tables(register_address) IsNot Nothing AndAlso ds.Tables(register_address).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(register_address).Rows(0)(col_reg_add_city)) Then
                         If ds.Tables(Tbl_city_List) IsNot Nothing Then
                             Dim row() As DataRow = ds.Tables(Tbl_city_List).Select(col_form_citylist_cit_id & "=" & ds.Tables(register_address).Rows(0)(col_reg_add_city))
                             If row.Length > 0 Then
@@ -708,10 +708,10 @@ Public Class cls_Generatexml_Form20B
                             sb.Append("<WhetherApprovalGranted>Yes</WhetherApprovalGranted>" & vbCrLf)
                             sb.Append("<EntitySerialNumberFromDomain> " & EWXMLFixValue(l_CoSeq.Trim) & "</EntitySerialNumberFromDomain>" & vbCrLf)
                             sb.Append("<ApprovalGrantedDate>" & l_dtApproval.ToString("yyyy-MM-dd") & "</ApprovalGrantedDate>" & vbCrLf)
-                            ' The approval number and the other-approval source are written as
-                            ' stored, with "0.00" when null.
-                            sb.Append("<ApprovalGrantedNumber> " & nvl(dr(col_FORM20B_approvno), "0.00") & "</ApprovalGrantedNumber>" & ChrW(13) & vbLf)
-                            sb.Append("<OtherApprovalReceivedFrom> " & nvl(dr(col_FORM20B_otherapp), "0.00") & "</OtherApprovalReceivedFrom>" & ChrW(13) & vbLf)
+                            ' The approval number and the other-approval source are written
+                            ' XML-escaped, with "0.00" when null.
+                            sb.Append("<ApprovalGrantedNumber> " & EWXMLFixValue(CStr(nvl(dr(col_FORM20B_approvno), "0.00"))) & "</ApprovalGrantedNumber>" & ChrW(13) & vbLf)
+                            sb.Append("<OtherApprovalReceivedFrom> " & EWXMLFixValue(CStr(nvl(dr(col_FORM20B_otherapp), "0.00"))) & "</OtherApprovalReceivedFrom>" & ChrW(13) & vbLf)
                             ' A stored 1 marks the approval as renewed and adds a valid-up-to date
                             ' from col_FORM20B_val3. Otherwise the date element is still written,
                             ' empty, so each block has the same shape.
