@@ -770,7 +770,7 @@ Public Class cls_Generatexml_Form23AC
                             ' charge register itself goes inside the tag below.
                             nCnt = BeforBoardAppSecRet()
                             If nCnt > 0 Then
-                                sbXbrl.Append("<SeparatelyDisclosedItemsOthersDetailsAbstract xsi:nil=""true"">" & nCnt & "</SeparatelyDisclosedItemsOthersDetailsAbstract>")
+                                sbXbrl.Append("<SeparatelyDisclosedItemsOthersDetailsAbstract xsi:nil=""false"">" & nCnt & "</SeparatelyDisclosedItemsOthersDetailsAbstract>")
                             End If
                         End If
                         sbXbrl.Append("<" & ChkNullStr(dr(tbl_Field_Name)).Trim)
@@ -1025,7 +1025,7 @@ Public Class cls_Generatexml_Form23AC
                             sbXbrl.Append(xbrl_DirDescOpen & hndlSpecialChars(ChkNullStr(dr(col_Desc))) & xbrl_DirDescClose)
                             sbXbrl.Append(xbrl_DirRemarkOpen & hndlSpecialChars(ChkNullStr(dr(col_Remark))) & xbrl_DirRemarkClose)
                         End If
-                        sbXbrl.Append(xbrl_DirNameOpen & ChkNullStr(dr(col_DirName)) & xbrl_DirNameClose)
+                        sbXbrl.Append(xbrl_DirNameOpen & hndlSpecialChars(ChkNullStr(dr(col_DirName))) & xbrl_DirNameClose)
                         sbXbrl.Append(xbrl_DirDesigOpen & hndlSpecialChars(ChkNullStr(dr(col_Designation))) & xbrl_DirDesigClose)
                         sbXbrl.Append(xbrl_DirDinOpen & hndlSpecialChars(ChkNullStr(dr(col_Din))) & xbrl_DirDinClose)
                         sbXbrl.Append(xbrl_Dir02)
