@@ -830,7 +830,7 @@ Public Class cls_Generatexml_Form23ACA
             Case "GET_City_NAME".Trim.ToLower
                 If Not _dsB_xmldata Is Nothing Then
                     If Not _dsB_xmldata.Tables("CAP_ACC_STRU") Is Nothing Then
-                        If Not _dsB_xmldata.Tables("APPLICANT_DTL") Is Nothing Then
+                        If Not _dsB_xmldata.Tables("APPLICANT_DTL") Is Nothing AndAlso _dsB_xmldata.Tables("CAP_ACC_STRU").Rows.Count > 0 Then
                             Dim drAddr() As DataRow = _dsB_xmldata.Tables("APPLICANT_DTL").Select(CStr("" & _dsB_xmldata.Tables("CAP_ACC_STRU").Rows(0)("DESC_ID")))
                             If drAddr.Length > 0 Then
                                 If NullToString(drAddr(0)("")).Trim().Length > 0 Then
