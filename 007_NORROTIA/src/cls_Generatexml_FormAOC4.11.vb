@@ -245,7 +245,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                 ' OrgName, cleaned but not trimmed.
                 If Not ds_INPUT Is Nothing Then
                     If ds_INPUT.Tables("tblDeclaration_General") IsNot Nothing Then
-                        If ds_INPUT.Tables("tblDeclaration_Party") IsNot Nothing Then
+                        If ds_INPUT.Tables("tblDeclaration_Party") IsNot Nothing AndAlso ds_INPUT.Tables("tblDeclaration_General").Rows.Count > 0 Then
                             Dim kq_check() As DataRow = ds_INPUT.Tables("tblDeclaration_Party").Select("Oid=" & ds_INPUT.Tables("tblDeclaration_General").Rows(0)("Series"))
                             If kq_check.Length > 0 Then
                                 result = vfnRemoveSpecialForXBRL(kq_check(0)("OrgName"))
@@ -331,7 +331,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                 ' in the description case.
                 If Not ds_INPUT Is Nothing Then
                     If ds_INPUT.Tables("tblDeclaration_General") IsNot Nothing Then
-                        If ds_INPUT.Tables("tblDeclaration_Party") IsNot Nothing Then
+                        If ds_INPUT.Tables("tblDeclaration_Party") IsNot Nothing AndAlso ds_INPUT.Tables("tblDeclaration_General").Rows.Count > 0 Then
                             Dim kq_check() As DataRow = ds_INPUT.Tables("tblDeclaration_Party").Select("Oid=" & ds_INPUT.Tables("tblDeclaration_General").Rows(0)("Series"))
                             If kq_check.Length > 0 Then
                                 ' Each of the first four parts is added, followed by ", ", only
