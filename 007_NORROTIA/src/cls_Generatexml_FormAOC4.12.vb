@@ -50,8 +50,8 @@ Partial Public Class cls_Generatexml_FormAOC4
                         ' before the closing element name.
                         If RmvNull(dr(Break_By), "") = Value_Y Then
                             txtstr.Append(RmvNull(RmvPrmk(dr(Header_Value))))
-                        ElseIf RmvNull(dr(Row_Span), "") = 1 Then
-                        ElseIf RmvNull(dr(Row_Span), "") = 0 Then
+                        ElseIf RmvNull(dr(Row_Span), "") = "1" Then
+                        ElseIf RmvNull(dr(Row_Span), "") = "0" Then
                             txtstr.Append(RmvNull(FormatValue(RmvPrmk(dr(Header_Value)))))
                         End If
                         txtstr.Append("<b>" & RmvPrmk(dr(Element_Name)).Trim & " </div>")
@@ -205,7 +205,7 @@ Partial Public Class cls_Generatexml_FormAOC4
             Case "MARET"
                 rtnstr = "03"
             Case "APRIL"
-                rtnstr = "03"
+                rtnstr = "04"
             Case "MEI"
                 rtnstr = "05"
             Case "JUNI"
@@ -242,7 +242,7 @@ Partial Public Class cls_Generatexml_FormAOC4
         ' Each pass takes num Mod 10 with the letter at position i as the unit, then drops
         ' that digit. For example, 7 on the first pass gives "v" followed by two "i"
         ' characters, which makes "vii". Later passes see digit 0 and leave buf unchanged.
-        For i = 1 To Len("ivxlcdm")
+        For i = 1 To Len("ivxlcdm") Step 2
             Select Case num Mod 10
                 Case 0, 1, 2, 3
                     ' PadLeft grows buf by exactly the digit's count of unit letters, so
@@ -257,7 +257,7 @@ Partial Public Class cls_Generatexml_FormAOC4
             End Select
             num = num \ 10
         Next i
-        ' Any value still left in num after all seven passes is shown as that many leading
+        ' Any value still left in num after all four passes is shown as that many leading
         ' dots.
         buf = buf.PadLeft(num + Len(buf), ".")
         If Int < 0 Then
