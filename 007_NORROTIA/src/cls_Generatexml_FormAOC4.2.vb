@@ -302,7 +302,12 @@ Partial Public Class cls_Generatexml_FormAOC4
                         End If
 
                     Catch ex As Exception
-
+                        objErrList = New Form23ACErrList
+                        objErrList.Message = ex.Message
+                        objErrList.MessageType = 1
+                        objErrList.frmName = divcashFLow
+                        m_ErrorSummary.Add(objErrList)
+                        Blnret = False
                     End Try
 
                 Else
