@@ -314,7 +314,7 @@ Partial Public Class cls_Generatexml_FormAOC4
             If (Not myDs.Tables("TblBalanceSheetKeyFigures") Is Nothing) Then
                 If myDs.Tables("TblBalanceSheetKeyFigures").Rows.Count > 0 Then
                     drApproval = myDs.Tables("TblBalanceSheetKeyFigures").Select(cnsAcTcCor & cnsChild2EleName & "='WhetherAccountsApproved'")
-                    If FixNull(drApproval(0)("Cont_TypeMemInd"), "NUMBER") = cnsStatusYes Then
+                    If drApproval.Length > 0 AndAlso FixNull(drApproval(0)("Cont_TypeMemInd"), "NUMBER") = cnsStatusYes Then
                         drDate = myDs.Tables("TblBalanceSheetKeyFigures").Select(cnsAcTcCor & cnsChild2EleName & "='DateOfBoardMeeting'")
                         If drDate.Length > 0 Then
                             objerr = New Form23ACErrList()
