@@ -298,7 +298,7 @@ Partial Public Class cls_Generatexml_FormAOC4
               If zpz.Tables(N_S_EE_SECURITY_LOCATION).Rows.Count > 0 Then
 
                 zps = New StringBuilder ' tao moi
-                zps.Append(zqh(zpt) & "<gol:Section403bTmbaPlansSchedule contextRef='FromThru1'/>" & Environment.NewLine)
+                zps.Append(zqh(zpt) & "<gol:Section403bTmbaPlansSchedule contextRef='FromThru1'>" & Environment.NewLine)
                 zpt = zpt + 1
                 ' index numbers the entries from 1 and is passed through zqj into each entry.
                 Dim index As Integer = 1
@@ -307,7 +307,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                 ' with its fields a further level deeper. zpt is stepped back after each entry and
                 ' again after the loop, so the depth returns to where it started.
                 For Each R20 As DataRow In zpz.Tables(N_S_EE_SECURITY_LOCATION).Rows
-                  zps.Append(zqh(zpt) & "<gol:Section403bTmbaPlansScheduleOutstandingStockOtherEmployers contextRef='FromThru1'/>" & Environment.NewLine)
+                  zps.Append(zqh(zpt) & "<gol:Section403bTmbaPlansScheduleOutstandingStockOtherEmployers contextRef='FromThru1'>" & Environment.NewLine)
                   zpt += 1
                   zps.Append(zqh(zpt) & "(unreadable)" & Environment.NewLine)
                   zps.Append(zqh(zpt) & "(unreadable)" & zqj(index) & "(unreadable)" & Environment.NewLine)
