@@ -19,9 +19,12 @@ Partial Public Class cls_Generatexml_FormAOC4
                 Dim zdRow As DataRow
                 Dim zdKeyPer() As DataRow
                 Dim zdLookup() As DataRow
+                Dim zdStartLen As Integer = 0
+                Dim zdStartDepth As Integer = zpt
                 ' Any exception raised while reading rows is caught and discarded, so the method
-                ' ends quietly with whatever it had already appended to zps.
+                ' ends quietly with zps and the depth as they were before this block.
                 Try
+                    zdStartLen = zps.Length
                     zdQuery = zpz.Tables("X_AOF_FU_YEAR").Select("Fiscal_Year_Query_ID=" & pId)
                     If zdQuery.Length > 0 Then
                         ' Only the first matching fiscal-year row is used when several share the
@@ -108,7 +111,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                         zps.Append(gsTab(zpt) & "        <d21:n2>" & Trim(zXValEnd) & "</d21:n2>" & vbNewLine)             'XBRL
                         zps.Append(gsTab(zpt) & "        <d21:ph>" & Trim(zXValPhone) & "</d21:ph>" & vbNewLine)             'XBRL
                         zps.Append(gsTab(zpt) & "        <d21:fa>" & Trim(zXValFax) & "</d21:fa>" & vbNewLine)             'XBRL
-                        zps.Append(gsTab(zpt) & "        <d21:ma>" & Trim(zXValMail) & "</d21:ma>" & vbNewLine)             'XBRL
+                        zps.Append(gsTab(zpt) & "        <d21:ma>" & Trim(System.Security.SecurityElement.Escape(zXValMail)) & "</d21:ma>" & vbNewLine)             'XBRL
                         zps.Append(gsTab(zpt) & "        <d21:pa>" & Trim(zXValAddress) & "</d21:pa>" & vbNewLine)             'XBRL
                         zps.Append(gsTab(zpt) & "    </d21:c>" & vbNewLine)                   'XBRL
 
@@ -117,7 +120,8 @@ Partial Public Class cls_Generatexml_FormAOC4
                     End If
 
                 Catch ex As Exception
-
+                    If Not (zps Is Nothing) Then zps.Length = zdStartLen
+                    zpt = zdStartDepth
                 End Try
 
             End If
