@@ -231,7 +231,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                             End If
                         ElseIf valueType = XbrlHelper.TypeDate Then
                             If XbrlHelper.IfNull(rows(0)("KETERANGAN"), XbrlHelper.Text(9)) > 0 Then
-                                result = UtilHelper.NumberToDate(CDec(XbrlHelper.IfNull(rows(0)("NILAI"), XbrlHelper.Text(10)))).ToString(XbrlHelper.Text(16))
+                                result = UtilHelper.NumberToDate(CDec(XbrlHelper.IfNull(rows(0)("KETERANGAN"), XbrlHelper.Text(10)))).ToString(XbrlHelper.Text(16))
                             End If
 
                         ElseIf valueType = XbrlHelper.TypeInteger Then
