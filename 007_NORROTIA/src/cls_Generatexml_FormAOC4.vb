@@ -197,7 +197,7 @@ Partial Public Class cls_Generatexml_FormAOC4
                 If dsXBRLData.Tables(TableName).Rows.Count > 0 Then
                     ' A 1 in either of the first two rows selects IsIFRS, and this takes
                     ' precedence over any other value in the first row.
-                    If (CDbl(dsXBRLData.Tables(TableName).Rows(0).Item("AccountingStandardName")) = 1 Or CDbl(dsXBRLData.Tables(TableName).Rows(1).Item("AccountingStandardName")) = 1) Then
+                    If (CDbl(dsXBRLData.Tables(TableName).Rows(0).Item("AccountingStandardName")) = 1 OrElse (dsXBRLData.Tables(TableName).Rows.Count > 1 AndAlso CDbl(dsXBRLData.Tables(TableName).Rows(1).Item("AccountingStandardName")) = 1)) Then
                         mdl_Decimal = GetDecimalVal.IsIFRS
                     ElseIf (CDbl(dsXBRLData.Tables(TableName).Rows(0).Item("AccountingStandardName")) = 2) Then
                         mdl_Decimal = GetDecimalVal.IsAccr2011
