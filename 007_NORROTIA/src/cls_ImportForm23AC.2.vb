@@ -217,7 +217,7 @@ Partial Public Class cls_ImportForm23AC
 
                         'Other operating expense [Member]
                         '------------------------------------
-                        ArrDataRecord = GetTagDataRecordId(cls_T0802ElementConstant23AC.cp_Research_development, FYearCr, cls_ColOrderByNumbers23AC.Col_First)
+                        ArrDataRecord = GetTagDataRecordId(cls_T0802ElementConstant23AC.cp_Other_operating, FYearCr, cls_ColOrderByNumbers23AC.Col_First)
                         For iRow = 0 To ArrDataRecord.Count - 1
                             ClsNewTag.Data_finTag.ID = ArrDataRecord(iRow)
                             ClsNewTag.Data_finTag.FlagN1 = cls_ReportKind23AC.Original
@@ -231,7 +231,7 @@ Partial Public Class cls_ImportForm23AC
                         ClsNewTag.Data_finTag.ElementName = cls_T0802ElementConstant23AC.cp_Other_operating
                         ClsNewTag.AddfinTag()
 
-                        ArrDataRecord = GetTagDataRecordId(cls_T0802ElementConstant23AC.cp_Research_development, FYearPr, StrFPFRN)
+                        ArrDataRecord = GetTagDataRecordId(cls_T0802ElementConstant23AC.cp_Other_operating, FYearPr, StrFPFRN)
                         For iRow = 0 To ArrDataRecord.Count - 1
                             ClsNewTag.Data_finTag.ID = ArrDataRecord(iRow)
                             ClsNewTag.Data_finTag.FlagN1 = cls_ReportKind23AC.Original
