@@ -48,6 +48,10 @@ Partial Public Class cls_ImportForm23AC
     ''' </summary>
     Dim type As String
     Dim P_UserLogId As Integer
+    ''' <summary>
+    ''' Set when a director or subsidiary record of the current company import is not stored.
+    ''' </summary>
+    Dim P_ImportFailed As Boolean
 
     ''' <summary>
     ''' Returns False when the dialog is cancelled. Otherwise it returns the result of copying the
@@ -143,6 +147,7 @@ Partial Public Class cls_ImportForm23AC
 
                     'COMPANY INFO
                     If IMPORT_CompanyFrom() = True Then
+                        P_ImportFailed = False
 
                         GetDataDesignation()
 
@@ -171,9 +176,13 @@ Partial Public Class cls_ImportForm23AC
 
                         Dim sd As Windows.Forms.DialogResult
 
-                        ' This message is reached whenever IMPORT_CompanyFrom returned True. The
-                        ' director and subsidiary Insert results do not affect it.
-                        sd = MessageBox.Show("All Imported data  Saved Successfully.", ClsCommon.ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        ' This message is reached whenever IMPORT_CompanyFrom returned True. A
+                        ' director or subsidiary record that was not stored turns it into a warning.
+                        If P_ImportFailed Then
+                            sd = MessageBox.Show("Some imported data could not be saved.", ClsCommon.ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Else
+                            sd = MessageBox.Show("All Imported data  Saved Successfully.", ClsCommon.ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        End If
 
 
                     End If
@@ -293,7 +302,7 @@ Partial Public Class cls_ImportForm23AC
         Dim Address() As String
         ' The registered-office text is treated positionally. Part 0 is Line1, part 1 is Line2,
         ' part 2 is City, part 3 is Pin, part 4 is the state and part 5 is the country.
-        Address = RegisterOfficeAddress.Split(vbNewLine)
+        Address = RegisterOfficeAddress.Split(New String() {vbCrLf, vbLf, vbCr}, StringSplitOptions.None)
 
         ' Each part has its own Try, so an address with fewer parts fills the early fields and
         ' leaves the rest unset instead of aborting.
@@ -475,8 +484,11 @@ Partial Public Class cls_ImportForm23AC
 
                     xl.AddDirectorAddress()
                     Dim er As Boolean = xl.Insert(P_UserLogId, P_wex)
+                    If Not er Then
+                        P_ImportFailed = True
+                    End If
                 Catch ex As Exception
-
+                    P_ImportFailed = True
                 End Try
             Next
         End If
@@ -531,7 +543,7 @@ Partial Public Class cls_ImportForm23AC
 
         Dim RegisterOfficeAddress As String = GetCommon("Address_of_the_Registered_Office").Trim
         Dim Address() As String
-        Address = RegisterOfficeAddress.ToString.Split(vbNewLine)
+        Address = RegisterOfficeAddress.ToString.Split(New String() {vbCrLf, vbLf, vbCr}, StringSplitOptions.None)
 
         Try
             P_cm.Data_AddressReg.Line1 = Address(0)
@@ -639,6 +651,9 @@ Partial Public Class cls_ImportForm23AC
                 End If
                 P_sub.AddAbridged()
                 Dim InsertMaster As Boolean = P_sub.Insert(P_wex, P_UserLogId)
+                If Not InsertMaster Then
+                    P_ImportFailed = True
+                End If
             Next
         End If
 
