@@ -412,7 +412,7 @@ Partial Public Class cls_ImportForm23AC
                         clsFT.Data_finTag.ID = 0
                         ' Like the other previous-year sums, this one is computed only from
                         ' ReplacetextValueX results and not from the BP table rows.
-                        clsFT.Data_finTag.Amount = Val(ReplacetextValueX("918045")) + Val(ReplacetextValueX("918047")) + Val(ReplacetextValueX("918049")) + Val(ReplacetextValueX("918053")) + Val(ReplacetextValueX("918061"))
+                        clsFT.Data_finTag.Amount = Val(ReplacetextValueX("918056")) + Val(ReplacetextValueX("918058")) + Val(ReplacetextValueX("918060")) + Val(ReplacetextValueX("918064"))
                         clsFT.Data_finTag.FYear = FYearPre
                         clsFT.Data_finTag.ElementName = "BP4"
                         clsFT.Data_finTag.FlagN2 = FYearPreNumber
