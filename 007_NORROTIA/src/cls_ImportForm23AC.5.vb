@@ -54,6 +54,7 @@ Partial Public Class cls_ImportForm23AC
         Dim arrPeriodo2 As New ArrayList
         Dim strMainPath As String = ""
         Dim i As Integer
+        Dim importError As Exception = Nothing
 
         Dim fb As New FolderBrowserDialog
 
@@ -75,9 +76,9 @@ Partial Public Class cls_ImportForm23AC
             zvv.Show()
             Application.DoEvents()
 
-            ' One Try covers both passes. An exception not caught inside silently ends the
-            ' remaining files, but the wait form is still closed and the completion message is
-            ' still shown.
+            ' One Try covers both passes. An exception not caught inside ends the remaining
+            ' files; the wait form is still closed and an error message is shown instead of the
+            ' completion message.
             Try
                 dat = System.IO.Directory.GetFiles(strMainPath)
 
@@ -423,7 +424,7 @@ Partial Public Class cls_ImportForm23AC
                 Next
 
             Catch ex As Exception
-
+                importError = ex
             End Try
 
             zvv.Close()
@@ -434,10 +435,15 @@ Partial Public Class cls_ImportForm23AC
 
             ' The message names the Imported folder. Files that were imported rather than moved
             ' stay in the chosen folder.
-            MessageBox.Show("Import terminato. I files sono stati spostati nella cartella " & fil & "", MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If importError IsNot Nothing Then
+                MessageBox.Show("Import interrotto: " & importError.Message, MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show("Import terminato. I files sono stati spostati nella cartella " & fil & "", MAIN_TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
         End If
 
+        fb.Dispose()
 
     End Sub
 
