@@ -137,11 +137,13 @@ Public Class clsPrintMBP1
             ' either branch below runs.
             vpx_WordApp = New Word.Application
         Catch ex As Exception
+            Throw
         End Try
-        ' Exactly one company takes this branch, and its file name is built from pw_Address. Any
+        Try
+        ' Exactly one company takes this branch, and its file name is built from the company name. Any
         ' other count goes to the loop, where zero companies produce no PDF at all.
         If pr_SelCompList.Count = 1 Then
-            lpPdfFileName = pw_TempPdfFolder & "\MBP 1-" & pw_Address & ".pdf"
+            lpPdfFileName = pw_TempPdfFolder & "\MBP 1-" & pr_SelCompList(0).ToString.Trim & ".pdf"
             pw_sb = New StringBuilder
             ' Append returns the same StringBuilder, so each of these locals is just another
             ' reference to pw_sb; the markup builds up in one buffer in append order.
@@ -154,7 +156,9 @@ Public Class clsPrintMBP1
                  " class=" & Chr(34) & "yui-t1" & Chr(34) & ">")
             Dim htmlLetterHead As StringBuilder = pw_sb.Append("<div id=" & Chr(34) & "hd" & Chr(34) & ">")
 
-            pw_sb.Append("<div id=" & Chr(34) & "lettercontent" & Chr(34) & " style=" & Chr(34) & "margin-left:110px;margin-top:-230px; width:24cm; height:30cm;_height: 15cm; line-height:2px;font-size:12px; overflow: hidden !important;position: relative; overflow: hidden !important; " & Chr(34) & ">")
+            pw_sb.Append("<div id=" & Chr(34) & "lettercontent" & Chr(34) & " style=" & Chr(34) & "margin-left:110px;margin-top:-230px; width:24cm; height:30cm;_height: 15cm; line-height:2px;font-size:12px; overflow: hidden !important;position: relative; overflow: hidden !important; " & Chr(34) & ">" & _
+                "<div>&nbsp;</div><div>&nbsp;</div><div>&nbsp;</div><div>&nbsp;</div><div>&nbsp;</div><div class=" & Chr(34) & "tex_blue_hd_algn_ryt" & Chr(34) & ">")
+            pw_sb.Append(pr_SelCompList(0).ToString.Trim & "</div>")
             Dim htmlLetterContent As StringBuilder = pw_sb.Append("<div id=" & Chr(34) & "ft" & Chr(34) & ">")
             Dim htmlPart9 As StringBuilder = pw_sb.Append("" & pw_Address & "" & pw_RoE & "" & pw_CityCode & "" & pw_FileNo & "")
             Dim htmlPart10 As StringBuilder = pw_sb.Append("")
@@ -190,9 +194,8 @@ Public Class clsPrintMBP1
             PrepareHtmlFileNew(pw_sb, lpPdfFileName)
 
             Try
-                ' File.Copy does not overwrite. If a file with this name already exists in the
-                ' target folder, the copy throws and the catch leaves the existing file unchanged.
-                IO.File.Copy(lpPdfFileName, vpx_HtmlFilePath & "\MBP 1-" & pw_Address & ".pdf")
+                ' A file with this name already in the target folder is overwritten.
+                IO.File.Copy(lpPdfFileName, vpx_HtmlFilePath & "\MBP 1-" & pr_SelCompList(0).ToString.Trim & ".pdf", True)
             Catch ex As Exception
             End Try
         Else
@@ -285,10 +288,9 @@ Public Class clsPrintMBP1
                     WebUtilCs.clsPdfSign.SignPdf_Token1(lpPdfFileName, vpx_HtmlFilePath & "\MBP 1-" & pr_SelCompList(i).ToString.Trim & ".pdf")
                 Else
                     Try
-                        ' As in the single-company case, an existing target file makes the copy
-                        ' throw. The error is ignored, so the loop continues with the next
-                        ' company.
-                        IO.File.Copy(lpPdfFileName, vpx_HtmlFilePath & "\MBP 1-" & pr_SelCompList(i).ToString.Trim & ".pdf")
+                        ' As in the single-company case, an existing target file is overwritten.
+                        ' A failed copy is ignored, so the loop continues with the next company.
+                        IO.File.Copy(lpPdfFileName, vpx_HtmlFilePath & "\MBP 1-" & pr_SelCompList(i).ToString.Trim & ".pdf", True)
                     Catch ex As Exception
                     End Try
                 End If
@@ -296,15 +298,18 @@ Public Class clsPrintMBP1
 
         End If
 
-        ' Removes all temporary PDFs once every company has been handled; a failure here is
+        Finally
+        ' Removes all temporary PDFs at the end, even when a company fails; a failure here is
         ' ignored.
         Try
             IO.Directory.Delete(pw_TempPdfFolder, True)
         Catch ex As Exception
         End Try
-        ' Releases this wrapper's reference to the Word instance; the remaining count it returns
-        ' is not used.
+        ' Quits Word without saving and releases this wrapper's reference to the Word instance;
+        ' the remaining count it returns is not used.
+        vpx_WordApp.Quit(False)
         Dim lxFor As Integer = System.Runtime.InteropServices.Marshal.ReleaseComObject(vpx_WordApp)
+        End Try
     End Sub
     ''' <summary>
     ''' Renders one HTML string to a PDF at s1: it adds a fresh document, pastes the HTML into it
@@ -343,10 +348,11 @@ Public Class clsPrintMBP1
                       True, Microsoft.Office.Interop.Word.WdExportCreateBookmarks.wdExportCreateHeadingBookmarks, True, True, False, miss1)
 
 
-            ' Releases the COM wrappers for the selection and the document after export; the Word
-            ' instance itself stays alive for the next PDF.
+            ' Closes the document without saving and releases the COM wrappers for the selection
+            ' and the document after export; the Word instance itself stays alive for the next PDF.
             Dim lxFor As Integer = System.Runtime.InteropServices.Marshal.ReleaseComObject(lpSel)
 
+            .vpx_WordDocument.Close(WdSaveOptions.wdDoNotSaveChanges)
             Dim lxFor1 As Integer = System.Runtime.InteropServices.Marshal.ReleaseComObject(.vpx_WordDocument)
         End With
     End Sub
@@ -398,7 +404,7 @@ Public Class clsPrintMBP1
                     drList = pw_FMTableDs.Tables("FM1DirTable").Select("FormMBP1ID=" & pw_FormMBP1ID)
                     If drList.Length > 0 Then
                         pw_PartnerName = CStr(GlobalFunctions.NullToValue(drList(0).Item("PARTNAME"), ""))
-                        pw_PAN = CStr(GlobalFunctions.NullToValue(UtilHelper.NumberToDate(CDec(GlobalFunctions.NullToValue(drList(0).Item("PARTPAN"), "0"))), ""))
+                        pw_PAN = CStr(GlobalFunctions.NullToValue(drList(0).Item("PARTPAN"), ""))
                         pw_FileNo = CStr(GlobalFunctions.NullToValue(drList(0).Item("FileNum"), ""))
                     End If
 
