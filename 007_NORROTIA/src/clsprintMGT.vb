@@ -35,8 +35,8 @@ Public Class ClsprintMGT
     Dim authcapBLL As AuthCapital_BLL
     Private GUID As String = ""
     ''' <summary>
-    ''' Kept across calls: the one-argument GetShareAmount_Authorised only overwrites it when a row
-    ''' matches, so a miss returns the last value found, or 0 on a fresh instance.
+    ''' Reset to 0 by each call of the one-argument GetShareAmount_Authorised and overwritten only
+    ''' when a row matches, so a miss returns 0.
     ''' </summary>
     Dim authcapital_samount As Double = 0
 
@@ -150,7 +150,7 @@ Public Class ClsprintMGT
                         rt = New Net.Sgoliver.NRtfTree.Core.RtfTree()
                         rt.LoadRtfFile(exportpath & "\" & tmpname)
                     Catch ex As Exception
-
+                        Throw
                     End Try
                     ' Counts how many times each element-0 key is met; the count is kept per key
                     ' across the whole document.
@@ -199,10 +199,10 @@ Public Class ClsprintMGT
 
                                     ElseIf ar(3).ToStringEx = "companyaddress" Then
                                         ' Uses only row 0 of CompanyMaster. Address1 and Address2
-                                        ' are joined with no separator, then ", City - PinCode" is
-                                        ' added and the whole text is upper-cased, e.g. "12 MAIN
-                                        ' STBLOCK B, TOWN - 411001".
-                                        ClsGeneralPrint.Assignvaluetonode(ar(0), (FnX(ds.Tables("CompanyMaster").Rows(0)("Address1"), "S") & FnX(ds.Tables("CompanyMaster").Rows(0)("Address2"), "S") & ", " & FnX(ds.Tables("CompanyMaster").Rows(0)("City"), "S") & " - " & FnX(ds.Tables("CompanyMaster").Rows(0)("PinCode"), "S")).ToString().ToUpper())
+                                        ' are joined with ", " when Address2 is set, then ", City -
+                                        ' PinCode" is added and the whole text is upper-cased, e.g.
+                                        ' "12 MAIN ST, BLOCK B, TOWN - 411001".
+                                        ClsGeneralPrint.Assignvaluetonode(ar(0), (FnX(ds.Tables("CompanyMaster").Rows(0)("Address1"), "S") & If(FnX(ds.Tables("CompanyMaster").Rows(0)("Address2"), "S").ToString() = "", "", ", ") & FnX(ds.Tables("CompanyMaster").Rows(0)("Address2"), "S") & ", " & FnX(ds.Tables("CompanyMaster").Rows(0)("City"), "S") & " - " & FnX(ds.Tables("CompanyMaster").Rows(0)("PinCode"), "S")).ToString().ToUpper())
 
                                     ElseIf ar(3).ToStringEx = "authcapwd" Then
 
@@ -271,7 +271,7 @@ Public Class ClsprintMGT
                             Try
                                 rtfinp.SaveRtf(exportpath + "\" + FName)
                             Catch ex As Exception
-
+                                File.Delete(exportpath + "\" + FName)
                             End Try
                         Catch ex As Exception
 
@@ -283,6 +283,11 @@ Public Class ClsprintMGT
 
             Catch ex As Exception
 
+            Finally
+                Try
+                    File.Delete(exportpath & "\" & tmpname)
+                Catch ex As Exception
+                End Try
             End Try
 
         Else
@@ -298,6 +303,7 @@ Public Class ClsprintMGT
     ''' MasId, through the shared field described at its declaration.
     ''' </summary>
     Private Function GetShareAmount_Authorised(ByVal MasId As Integer) As Double
+        authcapital_samount = 0
         If printds IsNot Nothing Then
             If printds.Tables("Authorised_Capital") IsNot Nothing Then
                 Dim rows As DataRow() = printds.Tables("Authorised_Capital").[Select]("Mast_Id=" & MasId)
