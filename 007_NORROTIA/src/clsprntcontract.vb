@@ -123,6 +123,7 @@ Public Class Clsprntcontract
                         rtf.LoadRtfFile(outputDir & "\" & tempName)
                     Catch ex As Exception
                     End Try
+                    rtfTree = rtf
 
                     ' Each call gets the last row index, not the count. For example, three rows in
                     ' "sabt" pass 2. The first three tables follow the "sabt" rows and
@@ -189,7 +190,7 @@ Public Class Clsprntcontract
                                     ' as an empty cell, and any other value goes through
                                     ' ReplaceChar. Obj11, SumArz1, Ekh1 and Beh1 follow the same
                                     ' pattern.
-                                    If vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode"), "").ToString.Trim <> 0 Then
+                                    If Val(vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode"), "").ToString.Trim) <> 0 Then
                                         FillNodeText(Go_rtf(0), WebControlCS.UtilHelper.ReplaceChar(vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode"), "")))
                                     Else
                                         FillNodeText(Go_rtf(0), "")
@@ -208,7 +209,7 @@ Public Class Clsprntcontract
                                 ElseIf Go_rtf(0).Text = "nohe1" Then
                                     FillNodeText(Go_rtf(0), reportData.Tables("sabt").Rows(dbind_row)("DataType"))
                                 ElseIf Go_rtf(0).Text = "SumArz1" Then
-                                    If vxv(reportData.Tables("sabt").Rows(dbind_row)("InvestAmount"), "").ToString.Trim <> 0 Then
+                                    If Val(vxv(reportData.Tables("sabt").Rows(dbind_row)("InvestAmount"), "").ToString.Trim) <> 0 Then
                                         FillNodeText(Go_rtf(0), WebControlCS.UtilHelper.ReplaceChar(vxv(reportData.Tables("sabt").Rows(dbind_row)("InvestAmount"), "")))
                                     Else
                                         FillNodeText(Go_rtf(0), "")
@@ -222,7 +223,7 @@ Public Class Clsprntcontract
                                 ElseIf Go_rtf(0).Text = "OStartDate11" Then
                                     FillNodeText(Go_rtf(0), reportData.Tables("sabt").Rows(dbind_row)("ActiveProjectDate"))
                                 ElseIf Go_rtf(0).Text = "Obj11" Then
-                                    If vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode1"), "").ToString.Trim <> 0 Then
+                                    If Val(vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode1"), "").ToString.Trim) <> 0 Then
                                         FillNodeText(Go_rtf(0), WebControlCS.UtilHelper.ReplaceChar(vxv(reportData.Tables("sabt").Rows(dbind_row)("ObjCode1"), "")))
                                     Else
                                         FillNodeText(Go_rtf(0), "")
@@ -232,7 +233,7 @@ Public Class Clsprntcontract
                                 ElseIf Go_rtf(0).Text = "arz11" Then
                                     FillNodeText(Go_rtf(0), reportData.Tables("sabt").Rows(dbind_row)("Length1"))
                                 ElseIf Go_rtf(0).Text = "Ekh1" Then
-                                    If vxv(reportData.Tables("sabt").Rows(dbind_row)("imp"), "").ToString.Trim <> 0 Then
+                                    If Val(vxv(reportData.Tables("sabt").Rows(dbind_row)("imp"), "").ToString.Trim) <> 0 Then
                                         FillNodeText(Go_rtf(0), WebControlCS.UtilHelper.ReplaceChar(vxv(reportData.Tables("sabt").Rows(dbind_row)("imp"), "")))
                                     Else
                                         FillNodeText(Go_rtf(0), "")
@@ -259,7 +260,7 @@ Public Class Clsprntcontract
                                 ElseIf Go_rtf(0).Text = "DEndDate11" Then
                                     FillNodeText(Go_rtf(0), reportData.Tables("LoanData").Rows(dbind_row)("EndDevelopmentDate"))
                                 ElseIf Go_rtf(0).Text = "Beh1" Then
-                                    If vxv(reportData.Tables("LoanData").Rows(dbind_row)("Quality"), "").ToString.Trim <> 0 Then
+                                    If Val(vxv(reportData.Tables("LoanData").Rows(dbind_row)("Quality"), "").ToString.Trim) <> 0 Then
                                         FillNodeText(Go_rtf(0), WebControlCS.UtilHelper.ReplaceChar(vxv(reportData.Tables("LoanData").Rows(dbind_row)("Quality"), "")))
                                     Else
                                         FillNodeText(Go_rtf(0), "")
@@ -293,6 +294,10 @@ Public Class Clsprntcontract
                         End Try
                     Catch ex As Exception
 
+                    End Try
+                    Try
+                        File.Delete(outputDir & "\" & tempName)
+                    Catch ex As Exception
                     End Try
 
                 End If
