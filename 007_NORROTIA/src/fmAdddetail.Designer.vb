@@ -327,6 +327,7 @@ Partial Class fmAdddetail
         Me.Txt_noshrrek.Size = New System.Drawing.Size(154, 17)
         Me.Txt_noshrrek.TabIndex = 17
         Me.Txt_noshrrek.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Txt_noshrrek.BringToFront()
         '
         'Label12
         '
@@ -338,6 +339,7 @@ Partial Class fmAdddetail
         Me.Label12.TabIndex = 16
         Me.Label12.Tag = "Time"
         Me.Label12.Text = "จำนวนหุ้น"
+        Me.Label12.BringToFront()
         '
         'Label11
         '
