@@ -211,8 +211,9 @@ Public Class fmAdddetail
     End Sub
     ''' <summary>
     ''' Builds a new record from the current selections and fields and inserts it. Category, member
-    ''' and flag come from the parallel ItemData lists at the selected indexes, so both combos need
-    ''' a selection, or indexing fails. A success message appears only when Insert returns True.
+    ''' and flag come from the parallel ItemData lists at the selected indexes; btn_save_Click calls
+    ''' it only while both combos have a selection. A success message appears only when Insert
+    ''' returns True, and the saved row is then loaded so a second save updates it.
     ''' </summary>
     Private Sub _saveShareTrans()
         _webexpction = getNewObject()
@@ -250,6 +251,8 @@ Public Class fmAdddetail
         If (_tarnsadd.Insert(_webexpction, vvs)) Then
 
             Dim result4 As DialogResult = MessageBox.Show("เพิ่มข้อมูลซื้อขายสำเร็จ", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Call _getformthisday()
+            Call _setformthisdata(Me.cmb_CategoryOfShare.ItemData(cmb_CategoryOfShare.SelectedIndex), Me.Cmb_CtNm.ItemData(Cmb_CtNm.SelectedIndex))
         End If
     End Sub
 
@@ -298,6 +301,7 @@ Public Class fmAdddetail
     ''' _modetrns &gt; 0 means the current category and holder pair already has a saved row.
     ''' </summary>
     Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        If Me.cmb_CategoryOfShare.SelectedIndex < 0 Or Me.Cmb_CtNm.SelectedIndex < 0 Then Exit Sub
         If _modetrns > 0 Then
             _updateShareTrans()
         Else
