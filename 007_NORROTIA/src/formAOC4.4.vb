@@ -47,6 +47,7 @@ Partial Public Class formAOC4
                         xExcel.ActiveSheet("Q" & xColInner).Value = xFld(cRow(colAOCStatus), csFldString)
                         xExcel.ActiveSheet("R" & xColInner).Value = xFld(cRow(colorID), csFldID)
                     Catch exc As Exception
+                        MessageBox.Show(exc.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
                     ' The counter advances outside the Try, so a row that throws partway keeps its
                     ' slot and later rows do not move up, while the cells it already wrote stay
@@ -84,6 +85,7 @@ Partial Public Class formAOC4
                         End If
                         xExcelKeu.ActiveSheet("O" & x1ColMajor).Value = xFld(cRow2(colorID), csFldID)
                     Catch exc As Exception
+                        MessageBox.Show(exc.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
                     x1ColMajor += AOC.Col1Major_Inc
                 Next
@@ -104,6 +106,7 @@ Partial Public Class formAOC4
                         ' This grid has no end-date column, so the row ID goes in N rather than O.
                         xExcelKeus.ActiveSheet("N" & x2ColMajor).Value = xFld(cRow3(colorID), csFldID)
                     Catch exc As Exception
+                        MessageBox.Show(exc.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
                     x2ColMajor += AOC.Col2Major_Inc
                 Next
@@ -127,6 +130,7 @@ Partial Public Class formAOC4
                 Dim ar As IAsyncResult = BeginInvoke(New FBE(AddressOf xFormDBEventHandler))
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 End Class
