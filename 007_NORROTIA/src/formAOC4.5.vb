@@ -267,12 +267,20 @@ Partial Public Class formAOC4
 
             ' After a successful delete, DisplayData reloads the grids before the wait form closes
             ' and the confirmation appears.
-            If AOC4_Bll.DeleteRecEx1(al, wbstk_country, We) Then
-                Me.DisplayData()
-                frm_wait.Close()
-                Application.DoEvents()
-                Dim A_ = MessageBox.Show(wbdatadellmsg, wbInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            End If
+            Try
+                If AOC4_Bll.DeleteRecEx1(al, wbstk_country, We) Then
+                    Me.DisplayData()
+                    frm_wait.Close()
+                    Application.DoEvents()
+                    Dim A_ = MessageBox.Show(wbdatadellmsg, wbInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    frm_wait.Close()
+                    MessageBox.Show("The selected records could not be deleted.", wbInfo, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            Catch ex As Exception
+                If Not frm_wait.IsDisposed Then frm_wait.Close()
+                MessageBox.Show(ex.Message, wbInfo, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         ElseIf (selrowlist.Count > wbDef) Then
             Me.DisplayData()
             Dim ans As DialogResult = MessageBox.Show(wbdatadellmsg, wbInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -285,7 +293,7 @@ Partial Public Class formAOC4
         ' ascending order, higher rows are removed first, and each deletion leaves the lower row
         ' numbers still to be deleted pointing at the same rows.
         For i As Integer = selrowlist.Count To wbOneFive Step -wbOneTwo
-            Me.wbBukBu.ActiveSheet.Rows(selrowlist(i - wbOne)).Delete()
+            Me.wbBukBu2.ActiveSheet.Rows(selrowlist(i - wbOne)).Delete()
         Next
     End Sub
     ''' <summary>
@@ -295,7 +303,7 @@ Partial Public Class formAOC4
     Private Sub listdelrecx1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelRec.Click
         lstrecnoAOC4 = New ArrayList
         selrowlist = New ArrayList
-        Dim rowIdx As Integer = Me.wbBukBu2.ActiveCell.Row
+        Dim rowIdx As Integer = Me.wbBukBu2.Selection.Row
         Dim cnt As Integer = Me.wbBukBu2.Selection.Rows.Count
         If (rowIdx > wbDefSem) Then
             ' Cancel is the default button, so pressing Enter does not delete.
@@ -303,13 +311,15 @@ Partial Public Class formAOC4
             If (Jwb = vbOK) Then
                 Dim recno As Integer
                 Dim ln As Integer
-                ' Covers the rows of the current selection, starting at the active cell's row.
+                ' Covers the rows of the current selection, starting at its top row.
                 For ln = rowIdx To ((cnt + rowIdx) - wbOne) Step wbOneOne
                     ' Column F holds the stored record number; only values above wbDef are sent
                     ' for deletion, but every visited row goes into selrowlist.
-                    recno = CInt(IfNull(Me.wbBukBu2.ActiveSheet("F" & ln).Value, ""))
-                    If (recno > wbDef) Then
-                        Dim i = Me.lstrecnoAOC4.Add(recno)
+                    If (NullToString(Me.wbBukBu2.ActiveSheet("F" & ln).Value).Trim.Length > 0) Then
+                        recno = CInt(IfNull(Me.wbBukBu2.ActiveSheet("F" & ln).Value, ""))
+                        If (recno > wbDef) Then
+                            Dim i = Me.lstrecnoAOC4.Add(recno)
+                        End If
                     End If
                     Dim j = Me.selrowlist.Add(ln)
                 Next
