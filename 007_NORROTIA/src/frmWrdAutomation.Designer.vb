@@ -245,13 +245,13 @@ Partial Class frmWrdAutomation
         '
         Me.PrivateCompanyToolStripMenuItem.Name = "PrivateCompanyToolStripMenuItem"
         Me.PrivateCompanyToolStripMenuItem.Size = New System.Drawing.Size(216, 22)
-        Me.PrivateCompanyToolStripMenuItem.Text = "Annual General Meeting Notice"
+        Me.PrivateCompanyToolStripMenuItem.Text = "Private Company"
         '
         'PublicCompanyToolStripMenuItem
         '
         Me.PublicCompanyToolStripMenuItem.Name = "PublicCompanyToolStripMenuItem"
         Me.PublicCompanyToolStripMenuItem.Size = New System.Drawing.Size(216, 22)
-        Me.PublicCompanyToolStripMenuItem.Text = "Annual General Meeting Notice"
+        Me.PublicCompanyToolStripMenuItem.Text = "Public Company"
         '
         'AuditorReportToolStripMenuItem
         '
