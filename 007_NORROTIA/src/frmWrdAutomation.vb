@@ -288,8 +288,8 @@ Partial Public Class frmWrdAutomation
     ''' <summary>
     ''' Each Format item that opens an external program builds its path from Application.StartupPath
     ''' plus the Audit subfolder. This item starts frm_Audit_BoardMtg.exe. File.Exists means a
-    ''' missing executable does nothing, and the empty Catch swallows any failure from
-    ''' Process.Start, so the user gets no message either way. The started process runs on its own;
+    ''' missing executable does nothing, and any failure from Process.Start is shown to the user
+    ''' in a message box. The started process runs on its own;
     ''' this form never waits for it.
     ''' </summary>
     Private Sub MinutesOfAGMToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinutesOfAGMToolStripMenuItem1.Click
@@ -303,14 +303,14 @@ Partial Public Class frmWrdAutomation
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
 
     ''' <summary>
     ''' The AGM notice item starts frm_Audit_AGMNoticeManfacturingcompany.exe, using the same
-    ''' existence check and silent Catch.
+    ''' existence check and message.
     ''' </summary>
     Private Sub AGMToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AGMToolStripMenuItem.Click
 
@@ -325,7 +325,7 @@ Partial Public Class frmWrdAutomation
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -352,14 +352,13 @@ Partial Public Class frmWrdAutomation
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
 
     ''' <summary>
-    ''' Both Director Report sub-items carry the caption "Annual General Meeting Notice". This one
-    ''' starts frm_Audit_DirectorReport.exe.
+    ''' The Director Report sub-item "Private Company" starts frm_Audit_DirectorReport.exe.
     ''' </summary>
     Private Sub PrivateCompanyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrivateCompanyToolStripMenuItem.Click
         Try
@@ -374,14 +373,13 @@ Partial Public Class frmWrdAutomation
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
 
     ''' <summary>
-    ''' The second of those identically captioned items starts frm_Audit_AGMNoticePublic.exe
-    ''' instead.
+    ''' The second sub-item, "Public Company", starts frm_Audit_AGMNoticePublic.exe instead.
     ''' </summary>
     Private Sub PublicCompanyToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PublicCompanyToolStripMenuItem.Click
         Try
@@ -396,7 +394,7 @@ Partial Public Class frmWrdAutomation
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -415,7 +413,7 @@ Partial Public Class frmWrdAutomation
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -435,7 +433,7 @@ Partial Public Class frmWrdAutomation
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
