@@ -228,6 +228,7 @@ Public Class frm_23B
 
         ' Reads the CERTIFICATE_TYPE of the chosen row; both branches copy the same index into the
         ' signed-by combo, keeping the two selections on the same certificate.
+        If cmb_AudNameorFirm.SelectedIndex < 0 Then Exit Sub
         iSelectedIndex = CInt(cmb_AudNameorFirm.ItemData1(cmb_AudNameorFirm.SelectedIndex))
         If iSelectedIndex = 1 Then
             cmb_signdby.SelectedIndex = cmb_AudNameorFirm.SelectedIndex
@@ -279,7 +280,7 @@ Public Class frm_23B
         ElseIf Not dt_DateRecptintimation.Checked Then
             MessageBox.Show("Please enter the date of receipt of intimation of appointment.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dt_DateRecptintimation.Focus()
-        ElseIf dt_DateAnnualGMeeting.Value.Date > dt_DateRecptintimation.Value.Date Then
+        ElseIf rb_WhtrAudiAppt_Yes.Checked AndAlso dt_DateAnnualGMeeting.Value.Date > dt_DateRecptintimation.Value.Date Then
             Dim dlgResult As DialogResult = MessageBox.Show("The date of receipt of intimation cannot be earlier than the date of annual general meeting.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dt_DateRecptintimation.Focus()
         ElseIf cmb_AudNameorFirm.SelectedIndex = -1 Then
@@ -682,18 +683,20 @@ Public Class frm_23B
 
     ''' <summary>
     ''' Stamps the template into savepdfpath by filling its XFA data from the XML file at the third
-    ''' argument; any exception is caught and ignored, so the caller still opens the output file.
+    ''' argument; on any exception the files are closed and the exception is passed to the caller.
     ''' </summary>
     Private Sub FillData(ByVal path As String, ByVal savepdfpath As String, ByVal empxacrofromscbCCI As String)
         Dim pdfreader As New iTextSharp.text.pdf.PdfReader(path)
         Dim x As Char
         x = "0"c
+        Dim fsOut As System.IO.FileStream = Nothing
 
         Try
             Dim oFormFillIn1 As iTextSharp.text.pdf.AcroFields
             ' Append mode is on, so the stamper adds its changes as an incremental update to the
             ' template's content.
-            Dim pdfstamper1 As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfreader, New System.IO.FileStream(savepdfpath, IO.FileMode.Create), x, True)
+            fsOut = New System.IO.FileStream(savepdfpath, IO.FileMode.Create)
+            Dim pdfstamper1 As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfreader, fsOut, x, True)
 
             oFormFillIn1 = pdfstamper1.AcroFields
 
@@ -706,7 +709,9 @@ Public Class frm_23B
             pdfstamper1.Close()
             pdfreader.Close()
         Catch Catchexception As Exception
-
+            If fsOut IsNot Nothing Then fsOut.Close()
+            pdfreader.Close()
+            Throw
         End Try
 
     End Sub
