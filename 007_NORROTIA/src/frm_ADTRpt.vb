@@ -131,11 +131,11 @@ Public Class frm_ADTRpt
             Return CallNextHookEx(hookID, nCode, wParam, lParam)
         End If
         If nCode = 0 Then
-            ' Copies the unmanaged event data into mHS so the click point survives after the
-            ' callback returns.
-            mHS = CType(Marshal.PtrToStructure(lParam, mHS.GetType()), MouseHookStruct)
             ' &H201 is WM_LBUTTONDOWN; every other mouse message is only passed down the chain.
             If wParam = CType(&H201, IntPtr) Then
+                ' Copies the unmanaged event data into mHS so the click point survives after the
+                ' callback returns.
+                mHS = CType(Marshal.PtrToStructure(lParam, mHS.GetType()), MouseHookStruct)
                 ' Modes 1–3 take items from objBookmarkList, and every other mode takes them from
                 ' objDropList. The drag flag and a non-blank display text must both be set;
                 ' clearing the flag afterwards means one drag yields one drop, however many clicks
@@ -177,8 +177,8 @@ Public Class frm_ADTRpt
     End Sub
 
     ''' <summary>
-    ''' Runs the drop on a separate, highest-priority thread so the hook callback returns quickly;
-    ''' the Word work itself happens in ProceddMousedown.
+    ''' Starts a separate, highest-priority thread so the hook callback returns quickly;
+    ''' ProceddMousedown then queues the Word work onto the UI thread.
     ''' </summary>
     Private Sub PNLDIS_Click() Handles Me.MousekDown
         worker1 = New System.Threading.Thread(AddressOf ProceddMousedown)
@@ -191,6 +191,10 @@ Public Class frm_ADTRpt
     ''' exception is swallowed, so a failed drop leaves the document as far as it got.
     ''' </summary>
     Public Sub ProceddMousedown()
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New RefreshDelegate(AddressOf ProceddMousedown))
+            Return
+        End If
         Try
             Dim objDoc As Word.Document = FrmOI.ActiveDocument
             Dim objWordApp As Word.Selection = objDoc.Application.Selection
@@ -215,13 +219,15 @@ Public Class frm_ADTRpt
                 ' ends at position 120 gives the range 108–120.
                 objWordApp1 = objDoc.Range(objWordApp.Start - objBookmarkList.bookmarkdisp.Length, objWordApp.End)
                 ObjWordName = objBookmarkList.bookmarkname
+            Else
+                objWordApp.TypeText(objDropList.DropItemdata)
             End If
             ' Probes name_1, name_2, … and stops at the first suffix not already present, for at
-            ' most Count−1 probes. Example: with Audit_1 and Audit_2 present and enough bookmarks
+            ' most Count probes. Example: with Audit_1 and Audit_2 present and enough bookmarks
             ' in the document, the new bookmark is Audit_3.
             Dim bmID As Integer = 1
             If (ObjWordName.Trim.Length > 0) Then
-                For I As Integer = 1 To objDoc.Bookmarks.Count - 1
+                For I As Integer = 1 To objDoc.Bookmarks.Count
                     If (objDoc.Bookmarks.Exists(ObjWordName & "_" & (bmID))) Then
                         bmID = bmID + 1
                     Else
@@ -297,11 +303,12 @@ Public Class frm_ADTRpt
             Dim objDoc As Word.Document = FrmOI.ActiveDocument
             Dim objWordApp As Word.Selection = objDoc.Application.Selection
             If objWordApp.Sentences.Last.Text.Contains(".") Then
-                objSeleWords = New clsWord
-                objSeleWords.StartPos = objWordApp.Sentences.Last.Start
-                objSeleWords.EndPos = objWordApp.Sentences.Last.End
-                objSeleWords.Sentance = objWordApp.Sentences.Last.Text
-                objSeleWords.SplitWord()
+                Dim objNewWords As New clsWord
+                objNewWords.StartPos = objWordApp.Sentences.Last.Start
+                objNewWords.EndPos = objWordApp.Sentences.Last.End
+                objNewWords.Sentance = objWordApp.Sentences.Last.Text
+                objNewWords.SplitWord()
+                objSeleWords = objNewWords
             End If
             Marshal.ReleaseComObject(objWordApp)
             Dim b As Integer = Marshal.ReleaseComObject(objDoc)
@@ -606,7 +613,7 @@ Public Class frm_ADTRpt
         objRng = objDoc.Range(objSeleWords.NewWordStartPos, objSeleWords.NewWordStartPos + bookmarkdisp.Length)
         'Book mark name will be unique because of cross master bookmark
         Dim bmID As Integer = 1
-        For I As Integer = 1 To objDoc.Bookmarks.Count - 1
+        For I As Integer = 1 To objDoc.Bookmarks.Count
             If (objDoc.Bookmarks.Exists(bookmarkname & "_" & (bmID))) Then
                 bmID = bmID + 1
             Else
@@ -652,7 +659,7 @@ Public Class frm_ADTRpt
         ' exists the next is BM_pbo_2. Any other type inserts the text with no bookmark.
         If BookMarkType = 3 Then
             ObjWordName = "Bm_ipo_"
-            For I As Integer = 1 To objDoc.Bookmarks.Count - 1
+            For I As Integer = 1 To objDoc.Bookmarks.Count
                 If (objDoc.Bookmarks.Exists(ObjWordName & (bmID))) Then
                     bmID = bmID + 1
                 Else
@@ -661,7 +668,7 @@ Public Class frm_ADTRpt
             Next
         ElseIf BookMarkType = 2 Then
             ObjWordName = "BM_pvo_"
-            For I As Integer = 1 To objDoc.Bookmarks.Count - 1
+            For I As Integer = 1 To objDoc.Bookmarks.Count
                 If (objDoc.Bookmarks.Exists(ObjWordName & (bmID))) Then
                     bmID = bmID + 1
                 Else
@@ -670,7 +677,7 @@ Public Class frm_ADTRpt
             Next
         ElseIf BookMarkType = 1 Then
             ObjWordName = "BM_pbo_"
-            For I As Integer = 1 To objDoc.Bookmarks.Count - 1
+            For I As Integer = 1 To objDoc.Bookmarks.Count
                 If (objDoc.Bookmarks.Exists(ObjWordName & (bmID))) Then
                     bmID = bmID + 1
                 Else
@@ -725,7 +732,7 @@ Public Class frm_ADTRpt
 
     ''' <summary>
     ''' Saves the working document to docfilename, passing False as the second Save argument, then
-    ''' closes it; any error is swallowed, so the caller cannot tell whether the save happened.
+    ''' closes it; any error is passed on to the caller.
     ''' </summary>
     Public Sub SaveDocument(ByVal docfilename As String)
         Try
@@ -735,6 +742,7 @@ Public Class frm_ADTRpt
             FrmOI.Close()
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -748,6 +756,7 @@ Public Class frm_ADTRpt
             FrmOI.Save(docfilename, True, misValue, misValue)
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Sub SaveDocumentResolutionMasterPreview(ByVal docfilename As String)
@@ -757,6 +766,7 @@ Public Class frm_ADTRpt
             Preview.Save(docfilename, True, misValue, misValue)
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -1036,9 +1046,9 @@ Public Class frm_ADTRpt
                     Dim rowNum As Integer = objBookMark.Range.Cells.Item(1).RowIndex
                     Dim colNum As Integer = objBookMark.Range.Cells.Item(1).ColumnIndex
                     If Not _ifcell Then
-                        ' Inserts Rows.Count−1 rows, but still writes every third row. Example:
-                        ' three rows insert two table rows and write at r, r+3 and r+6.
-                        _NoRow = tblDirPre.Rows.Count
+                        ' Inserts three rows per director after the first, as writes go to every third
+                        ' row. Example: three rows insert six table rows and write at r, r+3 and r+6.
+                        _NoRow = tblDirPre.Rows.Count * 3 - 2
                         For i As Integer = _NoRow - 1 To 1 Step -1
                             _ifcell = True
                             objBookMark.Range.Rows.Select()
@@ -1413,9 +1423,11 @@ Public Class frm_ADTRpt
                         _hstdata = New Hashtable
                     End If
                 End If
+                _direxp.Dispose()
 
             End If
         End If
+        boolExists = _hstdata.Count > 0
         Return _hstdata
     End Function
     ''' <summary>
