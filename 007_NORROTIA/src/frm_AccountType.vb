@@ -149,7 +149,7 @@ Public Class frm_AccountType
 
         If txt_DisplayName.Text.Trim.Length = 0 Then
             MessageBox.Show(MSG_VNeedCertificateDisplayName, MsgBoxApplication, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            txt_formName.Focus()
+            txt_DisplayName.Focus()
             Exit Function
         End If
 
