@@ -514,7 +514,7 @@ Public Class frm_AcountADT
                         ' The first ItemData1 entry decides how the value is read. With 4 or 6 the
                         ' companion combo's case is applied, and with 3 the selected ItemData
                         ' entry replaces the display text. Otherwise the shown text is used as is.
-                        If wbcmb.ItemData1.Item(0) = 4 Or wbcmb.ItemData1.Item(0) = 6 Then
+                        If wbcmb.ItemData1.Count > 0 AndAlso (wbcmb.ItemData1.Item(0) = 4 Or wbcmb.ItemData1.Item(0) = 6) Then
                             wbcmbdt = arr_FormHTML(wbcmb.Tag.ToString)
 
                             If wbcmbdt IsNot Nothing Then
@@ -529,7 +529,7 @@ Public Class frm_AcountADT
                                         wbcmbtxt = StrConv(wbcmbtxt, VbStrConv.ProperCase)
                                 End Select
                             End If
-                        ElseIf wbcmb.ItemData1.Item(0) = 3 Then
+                        ElseIf wbcmb.ItemData1.Count > 0 AndAlso wbcmb.ItemData1.Item(0) = 3 Then
                             wbcmbtxt = adjustData(wbcmb.ItemData(wbcmb.SelectedIndex), "")
 
                         End If
@@ -541,7 +541,7 @@ Public Class frm_AcountADT
                     ' Designation with the name found from the same index's ItemData1 value. It
                     ' also looks up the director details used for DirAdd.
                     If wbcmb.Tag = "GenDirectorname" Then
-                        If adjustData(wbcmb.SelectedIndex).Trim.Length > 0 Then
+                        If wbcmb.SelectedIndex >= 0 Then
                             AddInBookmark("DirName", wbcmb.ItemData(wbcmb.SelectedIndex))
                             AddInBookmark("Designation", getDesignation(wbcmb.ItemData1(wbcmb.SelectedIndex)))
                             dsdirdt = objdirbll.Getdetail(wbcmb.ItemData1(wbcmb.SelectedIndex), blnSaveData)
