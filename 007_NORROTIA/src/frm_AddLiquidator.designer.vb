@@ -324,7 +324,7 @@ Partial Class frm_AddLiquidator
         Me.txt_Addrs_City.ShowMessage = False
         Me.txt_Addrs_City.Size = New System.Drawing.Size(222, 21)
         Me.txt_Addrs_City.TabIndex = 2
-        Me.txt_Addrs_City.Text = "INDIA"
+        Me.txt_Addrs_City.Text = ""
         '
         'txt_Addrs_LineII
         '

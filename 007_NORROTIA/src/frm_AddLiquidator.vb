@@ -182,7 +182,7 @@ Public Class frm_AddLiquidator
     End Sub
 
     ''' <summary>
-    ''' Clears the place box too, overriding the "INDIA" text set at design time.
+    ''' Clears the place box too.
     ''' </summary>
     Private Sub FillEmptyRecord()
         Me.cmb_Addrs_State.SelectedIndex = 0
