@@ -132,7 +132,7 @@ Partial Class frm_AddPromoter
         Me.txt_DIN.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_DIN.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_DIN.ListView = Nothing
-        Me.txt_DIN.Location = New System.Drawing.Point(91, 74)
+        Me.txt_DIN.Location = New System.Drawing.Point(91, 51)
         Me.txt_DIN.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_DIN.MandatoryField = False
         Me.txt_DIN.Max = 16777215.0!
@@ -281,7 +281,7 @@ Partial Class frm_AddPromoter
         Me.txt_Name.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_Name.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_Name.ListView = Nothing
-        Me.txt_Name.Location = New System.Drawing.Point(91, 51)
+        Me.txt_Name.Location = New System.Drawing.Point(91, 5)
         Me.txt_Name.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_Name.MandatoryField = False
         Me.txt_Name.Max = 16777215.0!
