@@ -125,16 +125,16 @@ Public Class frm_AddPromoter
             Return Fvalidated
         End If
 
-        If (cmb_Category.Text = "Director" And txt_DIN.Text.Trim.Length = 0) Or (cmb_Category.Text = "Director" And Not txt_DIN.IsValidated And txt_DIN.Text.Trim.Length = 0) Then
+        If (cmb_Category.Text = "Director" And txt_DIN.Text.Trim.Length = 0) Or (cmb_Category.Text = "Director" And Not txt_DIN.ValidateText()) Then
             Dim rsp As DialogResult = MessageBox.Show("Please enter a valid DIN ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.txt_DIN.Focus()
             Return Fvalidated
         End If
 
-        ' Compares the trimmed, lower-cased entry with column 1 of every row in the main list, so
-        ' "ab12" and "AB12" count as the same value.
+        ' Compares the trimmed, lower-cased entry with column 1 of every other row in the main list,
+        ' so "ab12" and "AB12" count as the same value; the row being edited is skipped.
         For i As Integer = 0 To frmMain_8A.ListView_PromoterDirector.Items.Count - 1
-            If frmMain_8A.ListView_PromoterDirector.Items(i).SubItems(1).Text.ToLower() = Me.txt_DIN.Text.Trim.ToLower Then
+            If Not (m_IsEditMode AndAlso i = m_RecordNo) AndAlso frmMain_8A.ListView_PromoterDirector.Items(i).SubItems(1).Text.ToLower() = Me.txt_DIN.Text.Trim.ToLower Then
                 Dim rsp As DialogResult = MessageBox.Show("Record Already Exists, Please Enter another Value", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.txt_DIN.Focus()
                 Exit Function
