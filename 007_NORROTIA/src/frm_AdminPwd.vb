@@ -87,6 +87,8 @@ Public Class frm_AdminPwd
 
                                     End If
                                 Catch ex As Exception
+                                    Me.Cursor = Cursors.Default
+                                    MessageBox.Show("Certificate could not be deleted. " & ex.Message, gc_ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 End Try
 
 
@@ -134,8 +136,9 @@ Public Class frm_AdminPwd
         DataPFX = TB.GetPFXInfo
 
         Dim dtpk12 As New DataSet
+        Dim store As X509Store = New X509Store(StoreName.My, StoreLocation.CurrentUser)
+        Dim removed As Boolean = False
         Try
-            Dim store As X509Store = New X509Store(StoreName.My, StoreLocation.CurrentUser)
             store.Open(OpenFlags.ReadWrite)
             Dim Mycerts As New X509Certificate2
             Dim dr() As DataRow
@@ -148,8 +151,13 @@ Public Class frm_AdminPwd
             End If
             Dim tempFile As String = Folder & "\" & FileName
             File.WriteAllBytes(tempFile, bb)
-            Mycerts.Import(tempFile, EncriptDecript.Decrypt(pwd), System.Security.Cryptography.X509Certificates.X509KeyStorageFlags.DefaultKeySet)
+            Try
+                Mycerts.Import(tempFile, EncriptDecript.Decrypt(pwd), System.Security.Cryptography.X509Certificates.X509KeyStorageFlags.DefaultKeySet)
+            Finally
+                File.Delete(tempFile)
+            End Try
             store.Remove(Mycerts)
+            removed = True
             store.Close()
             Mycerts = Nothing
             store = Nothing
@@ -175,8 +183,10 @@ Public Class frm_AdminPwd
             End If
 
         Catch ex As Exception
+            If store IsNot Nothing Then store.Close()
             Me.Cursor = Cursors.Default
             Dim dr As DialogResult = MessageBox.Show("Database Error " & ex.Message & ".Close Token Capacity check button. And Try Again shortly.", gc_ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If removed = False Then Throw
         End Try
 
         dtpk12.Dispose()
