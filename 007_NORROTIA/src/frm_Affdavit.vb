@@ -41,7 +41,7 @@ Public Class frm_Affdavit
     Dim dt_Director, ds_Director As DataSet
     Dim Dict_DocumentT As Hashtable
     ''' <summary>
-    ''' GUID base name of the document first shown in the viewer, so each open form gets its own
+    ''' GUID base name of the document shown in the viewer, so each open form gets its own
     ''' file under FormR.
     ''' </summary>
     Dim tempFileName As String = ""
@@ -400,6 +400,7 @@ Public Class frm_Affdavit
                         If ht_Dtcombo.Contains(s_combo.Tag.ToString()) Then
                             Dim temp_calstring As String = s_combo.Text
                             Dim s_combo1 As WebControl.WebCombo = ht_Dtcombo(s_combo.Tag.ToString())
+                            temp_calstring = s_combo.Text
                             If Not s_combo1 Is Nothing Then
                                 Select Case s_combo1.Text
                                     Case "Upper Case"
@@ -410,7 +411,6 @@ Public Class frm_Affdavit
                                         temp_calstring = StrConv(temp_calstring, VbStrConv.ProperCase)
                                 End Select
                             End If
-                            temp_calstring = s_combo.Text
                             Me.AddInBookmark(s_combo.Tag, temp_calstring)
 
                         End If
@@ -690,6 +690,13 @@ Public Class frm_Affdavit
                 ' the merge starts from that saved file.
                 Me.AxFramerControl1.Save(Application.StartupPath & "\FormR\" & tempdocfile, True, Nothing, Nothing)
                 Me.AxFramerControl1.Close()
+                Try
+                    If tempFileName <> "" Then
+                        File.Delete(Application.StartupPath & "\FormR\" & tempFileName & ".doc")
+                    End If
+                Catch ex As Exception
+                End Try
+                tempFileName = System.IO.Path.GetFileNameWithoutExtension(tempdocfile)
                 Dim objrtfs1 As New ClsRtf()
                 Dim temprst As Boolean = objrtfs1.AddValueWithCtrl(Me.ht_SectionFile, Application.StartupPath & "\FormR\" & tempdocfile, Application.StartupPath & "\FormR\" & tempdocfile1)
                 objrtfs1 = Nothing
@@ -719,6 +726,10 @@ Public Class frm_Affdavit
             Dim tempocfile As String = UpDateASdt()
             If File.Exists(tempocfile) Then
                 printdacument(tempocfile)
+                Try
+                    File.Delete(tempocfile)
+                Catch ex As Exception
+                End Try
             End If
         End If
     End Sub
@@ -775,6 +786,10 @@ Public Class frm_Affdavit
                                 End If
                             End If
                             objsignpdf1.Dispose()
+                            Try
+                                File.Delete(tempdocfile1)
+                            Catch ex As Exception
+                            End Try
                         Catch ex As Exception
                         End Try
 
@@ -804,6 +819,16 @@ Public Class frm_Affdavit
 
             chk_sign.Enabled = False
         End If
+    End Sub
+
+    Private Sub frm_Affdavit_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Try
+            Me.AxFramerControl1.Close()
+            If tempFileName <> "" Then
+                File.Delete(Application.StartupPath & "\FormR\" & tempFileName & ".doc")
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
 
 
