@@ -26,9 +26,10 @@ Public Class frm_Appointmentdir12
     ''' </summary>
     Friend IsCloseWindow As Boolean
     ''' <summary>
-    ''' Maps the third '#' part of each bookmark key to the format combo made for it. Value controls
-    ''' look their format up by their own Tag, so a format is found only when that tag is also a key
-    ''' here. Add throws on a repeated key, which stops MakeControl.
+    ''' Maps the third '#' part of each bookmark key to the format combo made for it. Text boxes
+    ''' reach it through m_TablHash; date and name inputs look their format up by their own Tag, so
+    ''' for them a format is found only when that tag is also a key here. Add throws on a repeated
+    ''' key, which stops MakeControl.
     ''' </summary>
     Private m_HashcontrolList As Hashtable
     ''' <summary>
@@ -132,8 +133,7 @@ Public Class frm_Appointmentdir12
         MapControlForm()
 
         ' Three columns share a row: labels at x 33, inputs at x 379 and format combos at x 721.
-        ' Labels move down 26 pixels per row and the other columns 25, so after ten rows a label
-        ' sits at 342 against its input at 328, the gap growing one pixel per row.
+        ' All three columns move down 25 pixels per row, so each label stays beside its input.
         Dim locationlabel As Point = New Point(33, 82)
         Dim locationDateTimePicker As Point = New Point(379, 78)
         Dim Locationcmb As Point = New Point(721, 77)
@@ -187,7 +187,7 @@ Public Class frm_Appointmentdir12
                                 lbl.Size = New System.Drawing.Size(173, 17)
                                 Me.TabPage2.Controls.Add(lbl)
 
-                                locationlabel.Y = locationlabel.Y + 26
+                                locationlabel.Y = locationlabel.Y + 25
                                 m_flag = m_flag + 1
 
                                 Dim txtname As New TextBox
@@ -241,7 +241,7 @@ Public Class frm_Appointmentdir12
                                 lbl1.Text = bookmarkname
                                 lbl1.Size = New System.Drawing.Size(173, 17)
                                 Me.TabPage2.Controls.Add(lbl1)
-                                locationlabel.Y = locationlabel.Y + 26
+                                locationlabel.Y = locationlabel.Y + 25
                                 m_flag = m_flag + 1
 
                                 Dim dtp As New DateTimePicker
@@ -287,7 +287,7 @@ Public Class frm_Appointmentdir12
                                 lbl1.Text = bookmarkname
                                 lbl1.Size = New System.Drawing.Size(173, 17)
                                 Me.TabPage2.Controls.Add(lbl1)
-                                locationlabel.Y = locationlabel.Y + 26
+                                locationlabel.Y = locationlabel.Y + 25
                                 m_flag = m_flag + 1
 
                                 Dim cmb As New WebControl.WebCombo
@@ -335,7 +335,7 @@ Public Class frm_Appointmentdir12
                                 lbl1.Text = bookmarkname
                                 lbl1.Size = New System.Drawing.Size(173, 17)
                                 Me.TabPage2.Controls.Add(lbl1)
-                                locationlabel.Y = locationlabel.Y + 26
+                                locationlabel.Y = locationlabel.Y + 25
                                 m_flag = m_flag + 1
 
                                 Dim dtpyear As New DateTimePicker
@@ -568,11 +568,11 @@ Public Class frm_Appointmentdir12
                                 Exit Sub
 
                             Else
-                                ' When the tag is not a key of m_HashcontrolList, no value is
-                                ' recorded for this text box at all.
-                                If m_HashcontrolList.Contains(txtdata.Tag.ToString) Then
+                                ' When the tag has no format combo reachable through m_TablHash, no
+                                ' value is recorded for this text box at all.
+                                If m_TablHash.Contains(txtdata.Tag.ToString) AndAlso m_HashcontrolList.Contains(m_TablHash(txtdata.Tag.ToString)) Then
                                     Dim tmpcmb As WebControl.WebCombo
-                                    tmpcmb = CType(m_HashcontrolList(txtdata.Tag.ToString), WebControl.WebCombo)
+                                    tmpcmb = CType(m_HashcontrolList(m_TablHash(txtdata.Tag.ToString)), WebControl.WebCombo)
                                     Dim tifo As New System.Globalization.CultureInfo("hi-IN")
                                     Dim tvalue As String = txtdata.Text
 
@@ -653,7 +653,7 @@ Public Class frm_Appointmentdir12
                     ' txt_appointsecaddress from the detail lookup. Its ItemData1 entry is taken
                     ' as the numeric id for both lookups.
                     If cmbdata.Tag = "cmb_appointSCname" Then
-                        If NullToString(cmbdata.SelectedIndex).Trim.Length > 0 Then
+                        If cmbdata.SelectedIndex >= 0 Then
 
                             AddInBookmark("NewAddress", ReadComboBox(CInt(cmbdata.ItemData1.Item(cmbdata.SelectedIndex))))
 
@@ -946,11 +946,11 @@ Public Class frm_Appointmentdir12
             SaveFileDialog1.Filter = "Word Files|*.doc"
             SaveFileDialog1.FileName = "EbookletPrint.doc"
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                ' File.Copy runs with overwrite False, so an existing file at the chosen path
-                ' makes it throw, and the catch ends the step without opening anything.
+                ' File.Copy runs with overwrite True, so an existing file at the chosen path,
+                ' already confirmed in the dialog, is replaced.
                 Try
                     ' Copy the file.
-                    System.IO.File.Copy(tempdocfile, SaveFileDialog1.FileName, False)
+                    System.IO.File.Copy(tempdocfile, SaveFileDialog1.FileName, True)
 
                     Dim ps As System.Diagnostics.Process = System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
                 Catch ex As Exception
