@@ -26,8 +26,7 @@ Public Class frm_AuthorisedCapital
     ''' </summary>
     Private Authid As Integer
     ''' <summary>
-    ''' Id of the last class loaded or saved. The folio-setting button needs it above 0, and the
-    ''' duplicate-name check passes it along.
+    ''' Id of the last class loaded or saved. The folio-setting button needs it above 0.
     ''' </summary>
     Private mSelectIndex As Integer
     ''' <summary>
@@ -77,6 +76,7 @@ Public Class frm_AuthorisedCapital
         Authid = 0
         mSelectIndex = 0
         mShareType = 0
+        Addnew = True
         lst_AuthCap.Focus()
     End Sub
 
@@ -116,11 +116,11 @@ Public Class frm_AuthorisedCapital
                 txt_CategoryofShare.Focus()
                 Exit Function
             End If
-            ' The duplicate check sends the trimmed name and mSelectIndex to the business layer.
+            ' The duplicate check sends the trimmed name and Authid to the business layer.
             ' On a match the save stops with focus on the name.
             If Addnew Then
                 Dim objShareClass As New W23ACBLL.AuthCapital_BLL()
-                If objShareClass.IsExistShareCategory(txt_CategoryofShare.Text.Trim(), mSelectIndex, FromSource.SourceReg, BrasatiaException.BrasatiaException.getNewObject()) Then
+                If objShareClass.IsExistShareCategory(txt_CategoryofShare.Text.Trim(), Authid, FromSource.SourceReg, BrasatiaException.BrasatiaException.getNewObject()) Then
                     Dim RetVal1 As DialogResult = MessageBox.Show("Share Class Name already exists.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txt_CategoryofShare.Focus()
                     Exit Function
@@ -192,8 +192,8 @@ Public Class frm_AuthorisedCapital
             F_Wait.Show()
             clsAuthCapital = New W23ACBLL.AuthCapital_BLL()
 
-            ' Authid is 0 for a fresh entry and the loaded row's Id after a double-click; both go
-            ' through the same Insert call below.
+            ' Authid is 0 for a fresh entry and the loaded row's Id after a double-click or a save;
+            ' both go through the same Insert call below.
             clsAuthCapital.DataAuthcapialMaster.Id = Authid
             clsAuthCapital.DataAuthcapialMaster.shrclassname = txt_CategoryofShare.Text.Trim
             If Me.cmb_Typeofshares.SelectedIndex >= 0 Then
@@ -232,6 +232,7 @@ Public Class frm_AuthorisedCapital
                 If (Authid > 0) Then
                     Me.mSelectIndex = Authid
                     pClear_Fields()
+                    Authid = Me.mSelectIndex
                     fill_dtl_AuthCapital(Me.mSelectIndex)
                     Dim AddTrue As Boolean = False
                     ObjBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
@@ -252,9 +253,8 @@ Public Class frm_AuthorisedCapital
                 get_datalist_ShareRepository()
                 fillListView_mst_AuthCapital()
                 highlightselectedrow()
-                ' After this reset, a later save sends Id 0 unless a row is double-clicked to load
-                ' it again.
-                Authid = 0
+                ' Authid keeps the saved class's id, so a later save updates the class shown in
+                ' the panel.
                 btn_IncreaseORDecrease.Enabled = True
                 btn_save.Text = "Save"
                 Addnew = False
@@ -534,18 +534,20 @@ Public Class frm_AuthorisedCapital
             cmb_Typeofshares.SelectedIndex = 1
         End If
 
-        EnableShareTypeControls()
         If lst_AuthCap.SelectedItems.Count > 0 Then
             ' Column 0 holds the class Id. Val reads it, and a non-numeric value gives 0.
             Authid = CInt(Val(lst_AuthCap.SelectedItems.Item(0).SubItems.Item(0).Text))
             mSelectIndex = Authid
         End If
+        EnableShareTypeControls()
 
         get_datalist()
         get_datalist_ShareRepository()
         fillListView_mst_AuthCapital()
 
         If mSelectIndex > 0 Then
+            ' The clicked class is the one edited, even if clearing the panel above reset Authid.
+            Authid = mSelectIndex
             fill_dtl_AuthCapital(mSelectIndex)
         End If
         Addnew = False
@@ -634,9 +636,6 @@ Public Class frm_AuthorisedCapital
                         Me.txt_TotalAmount.Text = Format(Noofshares * ShareholdingAmount1, "")
                         txt_Noofshares.ReadOnly = True
                         txt_Noofshares.BackColor = Color.LightGray
-                        Listvieww = lst_AuthCap.Items.Add(NullToValue(Authid, "0"))
-
-                        lst_AuthCap.SelectedItems.IndexOf(Listvieww)
 
                     Else
                         ' Setting the count reruns CalculateTotalAmount through TextChanged. The
@@ -787,6 +786,8 @@ Public Class frm_AuthorisedCapital
                         fillListView_mst_AuthCapital()
                         clsAuthCapital = Nothing
                         Dim RetVal2 As DialogResult = MessageBox.Show("Record deleted successfully.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        Dim RetVal3 As DialogResult = MessageBox.Show(ObjBrasatiaException.DatabaseError, msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             End If
@@ -824,6 +825,9 @@ Public Class frm_AuthorisedCapital
         Me.cmb_Typeofshares.SelectedIndex = 0
         lst_AuthCap.Items.Clear()
         mShareType = 0
+        Addnew = True
+        ' A fresh entry has no class id yet, so its save inserts a new class.
+        Authid = 0
         btn_IncreaseORDecrease.Enabled = False
     End Sub
 
