@@ -184,7 +184,7 @@ Partial Public Class frm_BoardMeeting
         dtp_Completefrom.Checked = False
         dtp_pickto.Checked = False
         dtp_reqi2.Checked = False
-        btn_Word.Visible = False
+        btn_Word.Visible = RqID > 0
 
         rdo_AllAttend.Checked = True
         txtcomsearch.Text = ""
@@ -257,18 +257,18 @@ Partial Public Class frm_BoardMeeting
                     dtp_reqi2.Value = NumberToDate(CheckNothing(rw.Item("RCAll")))
                     dtp_reqi2.Checked = True
                 End If
-                ' A time is built as today's date in dd/MM/yyyy plus the converted stored time; if
+                ' A time is built as today's date plus the time of day of the converted stored time; if
                 ' the conversion fails, the exception is swallowed and the picker stays unchecked.
                 If CheckNothing(rw.Item("RCTimeattend"), "0") > 0 Then
                     Try
-                        dtp_Completefrom.Value = Date.Now.Date.ToString("dd/MM/yyyy") & " " & NumberToTime(CheckNothing(rw.Item("RCTimeattend")))
+                        dtp_Completefrom.Value = Date.Now.Date.Add(CDate(NumberToTime(CheckNothing(rw.Item("RCTimeattend")))).TimeOfDay)
                         dtp_Completefrom.Checked = True
                     Catch ex As Exception
                     End Try
                 End If
                 If CheckNothing(rw.Item("timeMeeting"), "0") > 0 Then
                     Try
-                        dtp_Tomeettime.Value = Date.Now.Date.ToString("dd/MM/yyyy") & " " & NumberToTime(CheckNothing(rw.Item("timeMeeting")))
+                        dtp_Tomeettime.Value = Date.Now.Date.Add(CDate(NumberToTime(CheckNothing(rw.Item("timeMeeting")))).TimeOfDay)
                         dtp_Tomeettime.Checked = True
                     Catch ex As Exception
                     End Try
