@@ -276,7 +276,9 @@ Partial Public Class frm_BoardMeeting
                 display = MessageBox.Show(oException.DatabaseError, A.dy.vvc, CType(A.j.re(687268), MessageBoxButtons), CType(A.j.re(687272), MessageBoxIcon))
             End If
         Catch ex As Exception
-
+            If objWait IsNot Nothing Then objWait.Close()
+            Application.DoEvents()
+            MessageBox.Show(ex.Message, A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -458,7 +460,8 @@ Partial Public Class frm_BoardMeeting
                     dtpPreMeetDate.Focus()
                     Exit Function
                 End If
-            ElseIf rbNotAvail.Checked And txtMediatorName.Text.Trim = "" Then
+            End If
+            If rbNotAvail.Checked And txtMediatorName.Text.Trim = "" Then
                 Dim display As DialogResult
                 display = MessageBox.Show(A.k.sj(917242), A.dy.vvc, CType(A.j.re(687528), MessageBoxButtons), CType(A.j.re(687532), MessageBoxIcon))
                 txtMediatorName.Focus()
