@@ -24,13 +24,10 @@ Partial Public Class frm_BoardMeeting
                 checked = False
             End If
 
-            ' Column 4 first sets the cell to True in every row. Only a clicked row whose column 7
-            ' is True can then hold the toggled value. Any other clicked row is made editable and
-            ' left True, so clicking column 4 never unticks it there.
+            ' In column 4, only a clicked row whose column 7 is True takes the toggled value.
+            ' Any other clicked row is made editable and left True, so clicking column 4 never
+            ' unticks it there.
             If j = 4 Then
-                For Each row As DataGridViewRow In Me.dgv_Mem_list.Rows
-                    row.Cells(j).Value = True
-                Next
                 If dgv_Mem_list.Rows(e.RowIndex).Cells(7).Value = True Then
                     dgv_Mem_list.Rows(e.RowIndex).Cells(j).Value = checked
                 Else
@@ -258,11 +255,10 @@ Partial Public Class frm_BoardMeeting
             Dim LTemp As ListViewItem = drgObject.Clone()
 
             ' This reads as "source is not lstBx_Available": only items dragged from lstBx_Apt
-            ' restore the black colour. This match is on Text, which is sub-item 0, unlike the
-            ' sub-item 1 key used elsewhere.
+            ' restore the black colour. This match is on the sub-item 1 key used elsewhere.
             If sourceName = "lstBx_Available" = False Then
                 For index = 0 To lstBx_Available.Items.Count - 1 Step 1
-                    If drgObject.Text = lstBx_Available.Items(index).Text = True Then
+                    If drgObject.SubItems(1).Text = lstBx_Available.Items(index).SubItems(1).Text Then
                         lstBx_Available.Items(index).ForeColor = Color.Black
                         Exit For
                     End If
