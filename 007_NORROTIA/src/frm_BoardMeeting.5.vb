@@ -26,8 +26,8 @@ Partial Public Class frm_BoardMeeting
     Private _ds As DataSet
     ''' <summary>
     ''' Meeting data returned by GetBD_Data (attendance list, committee memberships, the Logic row,
-    ''' agenda detail rows). It is assigned only in Update_TemplateCopy and read by IsCast, so
-    ''' IsCast sees whatever the last Update_TemplateCopy call loaded.
+    ''' agenda detail rows). It is assigned before a fresh copy's nodes are chosen and in
+    ''' Update_TemplateCopy, and read by IsCast, so IsCast sees whatever the last load returned.
     ''' </summary>
     Private _dsCastList As DataSet
     ''' <summary>
@@ -118,11 +118,15 @@ Partial Public Class frm_BoardMeeting
 
                                     If Not ds_Temp01.Tables(C_TABLE_NAME.TempNodeData_Table) Is Nothing Then
 
+                                        _DL = New BoardMeeting_Word_BLL
+                                        _dsCastList = _DL.GetBD_Data(BrasatiaException.BrasatiaException.getNewObject, _MeetingID, GlobalCL.ReportTypeReviewBoardID)
+                                        _DL = Nothing
+
                                         For Each dtr As DataRow In ds_Temp01.Tables(C_TABLE_NAME.TempNodeData_Table).Rows
 
-                                            ' IsCast reads _dsCastList, which Update_TemplateCopy
-                                            ' assigns only after this loop. While the field is
-                                            ' still Nothing, the Signature, BoardMeeting001,
+                                            ' IsCast reads _dsCastList, which is loaded for this
+                                            ' meeting just before this loop. If that load returns
+                                            ' Nothing, the Signature, BoardMeeting001,
                                             ' Subcommittee and BM001 tags are left out of the
                                             ' copy, and every other non-blank tag is kept.
                                             If IsCast(NullToString(dtr("TagName"))) = True Then
