@@ -59,6 +59,7 @@ Public Class frm_BoardMeetingList
     Private Sub FillData_Table()
 
         Ds = New DataSet
+        strdelete_Id = Nothing
         Me.btn_Delete.Enabled = False
         Me.lvw_BoardMasterList.Items.Clear()
 
@@ -69,11 +70,11 @@ Public Class frm_BoardMeetingList
         Dim count As Integer
 
         count = 0
-        ' For p_Id = 5 the filter becomes "Company_Info.company_id LIKE  '5%'", a prefix match on
+        ' For p_Id = 5 the filter becomes "Company_Info.company_id LIKE  '5'", a whole match on
         ' the id text.
         StartLetter = "Company_Info.company_id LIKE  '"
         ValueSearch = StartLetter & CStr(p_Id)
-        ValueSearch = ValueSearch & "%'"
+        ValueSearch = ValueSearch & "'"
         Ds = objBankMaster.GetDb_Data_ForSearch(ValueSearch, _wtelException, p_Userlogin)
         Dim UserItem As ListViewItem
         ' A null result or a missing BoardMeeting_Word_TB table leaves the list empty with Delete
@@ -164,7 +165,7 @@ Public Class frm_BoardMeetingList
         Dim iButton As DialogResult
         If nID > 0 Then
 
-            iButton = MessageBox.Show("ต้องการลบข้อมูล Board Meeting ID: " & Convert.ToString(Me.lvw_BoardMasterList.FocusedItem.Text) & "  ใช่ หรือไม่ ", p_MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            iButton = MessageBox.Show("ต้องการลบข้อมูล Board Meeting ID: " & Convert.ToString(nID) & "  ใช่ หรือไม่ ", p_MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
             If iButton = DialogResult.No Then Exit Sub
 
