@@ -42,7 +42,7 @@ Partial Public Class frm_CapitalStructure
     ''' Runs on form load, on every key press, and as the worker's DoWork.
     ''' </summary>
     Private Sub frm_CapitalStructure_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyDown, MyBase.Load, bkw_filldata.DoWork
-        Me.WindowState = 2
+        If Not Me.InvokeRequired Then Me.WindowState = 2
         ' RunWorkerAsync throws InvalidOperationException when the worker is already running, so
         ' this check allows at most one run at a time. When this method runs as DoWork, IsBusy is
         ' already true, so it starts nothing.
