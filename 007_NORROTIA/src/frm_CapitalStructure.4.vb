@@ -111,12 +111,9 @@ Partial Public Class frm_CapitalStructure
     End Sub
 
     ''' <summary>
-    ''' Handles TextChanged of one field, so any edit there, even a single typed character, empties
-    ''' every field listed, that field included. Clearing its own trigger field raises the event
-    ''' once more, so a nested pass runs the whole list. In that pass the field is already empty, so
-    ''' no further event follows, and the outer pass then finishes the list.
+    ''' Handles Click of the action button, so pressing it empties every field listed.
     ''' </summary>
-    Private Sub ClearFields() Handles __n58f7b0780592032e4d8602a3.TextChanged
+    Private Sub ClearFields() Handles __n60f36778672960a29dea1793.Click
         ' None of the row handlers shown reads these leading fields, so clearing them causes no
         ' recomputation.
         __ndbc1b4c900ffe48d575b5da5.Text = ""
