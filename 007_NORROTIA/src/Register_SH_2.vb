@@ -248,7 +248,7 @@ Public Class Register_SH_2
                     li_row += 1
                 Next
                 If grd__reg_FormSH2.Rows.Count > 1 Then
-                    grd__reg_FormSH2.Rows(grd__reg_FormSH2.Rows.Count - 2).Cells(1).Value = grd__reg_FormSH2.Rows.Count
+                    grd__reg_FormSH2.Rows(grd__reg_FormSH2.Rows.Count - 2).Cells(1).Value = grd__reg_FormSH2.Rows.Count - 1
                 End If
             End If
         End If
@@ -304,7 +304,7 @@ Public Class Register_SH_2
     ''' <summary>
     ''' DoWork runs on a pool thread, so InvokeRequired is normally True, and Invoke runs
     ''' Import_Data on the UI thread while the worker waits. All grid and form work therefore stays
-    ''' on the UI thread. Exceptions are swallowed.
+    ''' on the UI thread. An exception closes the wait window and is shown on the UI thread.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
@@ -314,7 +314,16 @@ Public Class Register_SH_2
                 Me.BeginInvoke(New dMakeForm(AddressOf Import_Data))
             End If
         Catch ex As Exception
+            Me.Invoke(New Action(Of String)(AddressOf Show_Load_Error), ex.Message)
         End Try
+    End Sub
+
+    Private Sub Show_Load_Error(ByVal message As String)
+        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then
+            frm.Close()
+            frm.Dispose()
+        End If
+        MessageBox.Show(message, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     ''' <summary>
@@ -407,7 +416,7 @@ Public Class Register_SH_2
     ''' <summary>
     ''' Deletes the row last recorded by CellMouseClick, using its ID from the hidden column 0. Rows
     ''' without a positive ID are left both in the grid and in the database. On success the grid is
-    ''' reloaded; any exception is ignored.
+    ''' reloaded; an exception shows an error message.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
         If MessageBox.Show("Are you sure to remove this row from list...", dy.prg_title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -434,7 +443,10 @@ Public Class Register_SH_2
                     End If
                 End If
             Catch ex1 As Exception
-
+                If frm IsNot Nothing AndAlso Not frm.IsDisposed Then
+                    frm.Close()
+                End If
+                MessageBox.Show("Error In Delete Row...", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
             frm.Dispose()
@@ -582,6 +594,7 @@ Public Class Register_SH_2
                 End If
             End If
             If ATOSNULL(grd__reg_FormSH2.Rows(i).Cells(4).Value, "c").ToString.Trim.Length > 3 And ATOSNULL(grd__reg_FormSH2.Rows(i).Cells(11).Value, "c").ToString.Trim.Length > 3 Then
+                date2 = ATOSNULL(grd__reg_FormSH2.Rows(i).Cells(4).Value, "c")
                 date3 = ATOSNULL(grd__reg_FormSH2.Rows(i).Cells(11).Value, "c")
                 If date2.Date > date3.Date Then
                     grd__reg_FormSH2.Rows(i).Cells(4).Style.BackColor = Color.Red
@@ -659,7 +672,7 @@ Public Class Register_SH_2
     ''' after a header click the stored -1 blocks the insert.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
-        If trw_Remark_row >= 0 Then
+        If trw_Remark_row >= 0 AndAlso Not grd__reg_FormSH2.Rows(trw_Remark_row).IsNewRow Then
             If MessageBox.Show("Are You Sure To Add Rows ..." & NullToStr(grd__reg_FormSH2.Rows(trw_Remark_row).Cells(1).Value).Trim & "!!", dy.prg_title, MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.OK Then
                 grd__reg_FormSH2.Rows.Insert(trw_Remark_row + 1, 1)
             End If
