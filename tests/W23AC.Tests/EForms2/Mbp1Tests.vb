@@ -128,6 +128,59 @@ Namespace EForms2
         End Sub
 
         <Fact>
+        Public Sub Mbp1PrintedForOneCompanyWritesThatCompanysPdfWithItsName()
+            Dim main As MdiMain = Nothing, launch As Action = Nothing
+            Dim f = OpenWithTwoDirectors(main, launch)
+            Dim director = Member(Of WebControl.WebCombo)(f, "cmb_NameOfDir")
+            director.SelectedIndex = director.FindStringExact("Vikram Sen ")
+            Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Beta Private Limited", "U12345MH2010PTC012345", "Director", "15/06/2014", Nothing, "")
+            Member(Of DataGridView)(f, "grd_NoticeDetails").Rows.Add("Gamma LLP", "AAB-1234", "Partner", "01/04/2015", Nothing, "")
+            Member(Of TextBox)(f, "txt_Place").Text = "Mumbai"
+            Member(Of DateTimePicker)(f, "dtp_Date").Checked = True
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            f.Close()
+            launch()
+            Pump()
+            Dim chooser = Application.OpenForms.OfType(Of frm_FormMBP1_NewOrUpdate)().Single()
+            m_UnderTest.Add(chooser)
+            Member(Of ListView)(chooser, "lvw_FormMBP1_2_Data").Items(0).Selected = True
+            Member(Of Button)(chooser, "btn_update").PerformClick()
+            Pump()
+            Dim g = main.MdiChildren.OfType(Of frm_FormMBP1)().Single(Function(x) x IsNot f)
+            m_UnderTest.Add(g)
+            Member(Of Button)(g, "btn_GeneratePDF").PerformClick()
+            Pump()
+            Dim pick = Application.OpenForms.OfType(Of FormMBP1_CompnyList)().Single()
+            m_UnderTest.Add(pick)
+            ' Only Gamma LLP ticked.
+            For Each item As ListViewItem In Member(Of ListView)(pick, "lvw_FormMBP1_CompanyList").Items
+                item.Checked = item.Text = "Gamma LLP"
+            Next
+            Dim folder = IO.Path.Combine(m_Folder, "One")
+            IO.Directory.CreateDirectory(folder)
+            Dim closer = DirectCast(GetType(EFormTestBase).GetField("_m_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Me), Timer)
+            closer.Stop()
+            Using answer As New Timer With {.Interval = 50}
+                AddHandler answer.Tick, Sub()
+                                            For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso Not m_UnderTest.Contains(x)).ToList()
+                                                If d.Text = "Browse For Folder" Then XmlImport.XmlJobsTests.AnswerFileDialog(d, folder) Else d.Close()
+                                            Next
+                                        End Sub
+                answer.Start()
+                Member(Of Button)(pick, "btn_Print").PerformClick()
+                Pump()
+            End Using
+            closer.Start()
+            Assert.Equal({"MBP 1-Gamma LLP.pdf"}, IO.Directory.GetFiles(folder).Select(Function(x) IO.Path.GetFileName(x)))
+            Dim reader As New iTextSharp.text.pdf.PdfReader(IO.Path.Combine(folder, "MBP 1-Gamma LLP.pdf"))
+            Dim page As String = Text.RegularExpressions.Regex.Replace(Text.Encoding.ASCII.GetString(reader.GetPageContent(1)), "\)-?\d+\(", "")
+            reader.Close()
+            Assert.Contains("Gamma LLP", page)
+            gg_MdiMain = Nothing
+        End Sub
+
+        <Fact>
         Public Sub Mbp1UpdateSelectedListFillsTheFirstDirectorsCompaniesFromTheMcaHostAndSavesThem()
             Dim requests As New List(Of String)
             CompanyPeople.PeopleTests.StartMcaHost(requests)
