@@ -627,6 +627,19 @@ Namespace Registers
             Assert.Contains("Acme Holdings", IO.File.ReadAllText(target))
         End Sub
         <Fact>
+        Public Sub KmpRegisterExcelLayoutOpenedWithNoDirectoryTakesDownItsWaitWindow()
+            Dim template = IO.Path.Combine(Application.StartupPath, "XBRLTemplate", "kmp1.xls")
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(template))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XBRLTemplate", "kmp1.xls"), template, True)
+            Answers(GetType(SelectFormat)) = Sub(f)
+                                                  Member(Of RadioButton)(f, "rb_excel").Checked = True
+                                                  Member(Of Button)(f, "btn_OK").PerformClick()
+                                              End Sub
+            Dim before = Application.OpenForms.OfType(Of frm_wait)().ToList()
+            Launch(Of RegisterKmp_Ex)("RegisterToolStripMenuItem")
+            Assert.Empty(Application.OpenForms.OfType(Of frm_wait)().Except(before))
+        End Sub
+        <Fact>
         Public Sub TransfersAndKmpRegistersOpenWithTheirEntitysColumns()
             Dim sh10 = Open(New FormSH_10)
             sh10.sendoption(0, 0)
