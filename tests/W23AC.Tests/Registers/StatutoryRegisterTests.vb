@@ -672,6 +672,27 @@ Namespace Registers
             Assert.Equal(Drawing.Color.Red, row.Cells(4).Style.BackColor)
             Assert.Equal(0, Rows("SELECT * FROM Form_SH2").Rows.Count)
         End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterKeepsItsSerialNumbersWhenSavedAgain()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            For Each folio In {"F-1", "F-2"}
+                Dim row = grid.Rows(grid.Rows.Add())
+                row.Cells(2).Value = folio
+                row.Cells(4).Value = New Date(2026, 5, 2)
+                row.Cells(6).Value = "01-May-2026"
+                row.Cells(11).Value = "10-May-2026"
+            Next
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            ' Saved again as listed after the first save: each row keeps its own number.
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal({1, 2}, Rows("SELECT S_No FROM Form_SH2 ORDER BY Folio_No").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        End Sub
         ' Each Excel layout opens the workbook shipped beside the program (the runner's folder here)
         ' in its document control.
         <Theory>
