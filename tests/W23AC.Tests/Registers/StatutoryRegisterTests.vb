@@ -693,6 +693,26 @@ Namespace Registers
             Pump()
             Assert.Equal({1, 2}, Rows("SELECT S_No FROM Form_SH2 ORDER BY Folio_No").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
         End Sub
+        <Fact>
+        Public Sub ShareCertificateRegisterSavesADuplicateDatedAfterItsOwnIssueBelowAnOlderRow()
+            Dim frm = Open(New Register_SH_2)
+            frm.sendoption(0, 0)
+            frm.Show()
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd__reg_FormSH2")
+            Dim first = grid.Rows(grid.Rows.Add())
+            first.Cells(2).Value = "F-1"
+            first.Cells(4).Value = New Date(2026, 6, 1)
+            first.Cells(6).Value = "01-May-2026"
+            ' No original share date; issued on 2 May, its duplicate on 10 May.
+            Dim second = grid.Rows(grid.Rows.Add())
+            second.Cells(2).Value = "F-2"
+            second.Cells(4).Value = New Date(2026, 5, 2)
+            second.Cells(11).Value = "10-May-2026"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.True(2 = Rows("SELECT * FROM Form_SH2").Rows.Count, String.Join(" | ", Messages))
+        End Sub
         ' Each Excel layout opens the workbook shipped beside the program (the runner's folder here)
         ' in its document control.
         <Theory>
