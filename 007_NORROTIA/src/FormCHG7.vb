@@ -1061,7 +1061,7 @@ Public Class FormCHG7
     ''' that row's serial.
     ''' </summary>
     Private Sub InsertRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
-        If irow_selected >= 0 Then
+        If irow_selected >= 0 AndAlso Not Me.grd__reg_FormCHG4.Rows(irow_selected).IsNewRow Then
             Dim result As DialogResult
             result = MessageBox.Show(My.Language.InsertRow & NVLString(Me.grd__reg_FormCHG4.Rows(irow_selected).Cells(1).Value).Trim & My.Language.InsertRowTitle, DataCl.G_title, System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question)
             If result = System.Windows.Forms.DialogResult.Yes Then
