@@ -938,8 +938,9 @@ Public Class Form_MBP
     ''' row's No.
     ''' </summary>
     Private Sub InsertRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
-        ' Does nothing until a data cell has been clicked, and also after a header click.
-        If _CurrRow >= 0 Then
+        ' Does nothing until a data cell has been clicked, and also after a header click or a click
+        ' on the new-entry row.
+        If _CurrRow >= 0 AndAlso Not grd__reg_FormCHG4.Rows(_CurrRow).IsNewRow Then
             If MessageBox.Show("هل أنت متأكد من إضافة صف فارغ تحت" + GetString(grd__reg_FormCHG4.Rows(_CurrRow).Cells(1).Value).Trim + "؟", MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                 ' Inserting raises RowsAdded, which shifts the No. of every following row down by
                 ' one.
