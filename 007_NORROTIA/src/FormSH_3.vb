@@ -440,7 +440,7 @@ Public Class FormSH_3
     ''' <summary>
     ''' Deletes the record whose key is in cell 0 of the last clicked row, then reloads. Rows with
     ''' key 0 are skipped without a message. Exceptions, including the failed lookup when
-    ''' Data_Row_Id is -1, fall into the empty Catch.
+    ''' Data_Row_Id is -1, close the wait window and show the delete error message.
     ''' </summary>
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteRowToolStripMenuItem.Click
 
@@ -471,7 +471,10 @@ Public Class FormSH_3
                     End If
                 End If
             Catch ex As Exception
-
+                If Wait_Window IsNot Nothing AndAlso Not Wait_Window.IsDisposed Then
+                    Wait_Window.Close()
+                End If
+                MessageBox.Show("حدث خطأ أثناء المسح " & vbCrLf, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             Wait_Window.Dispose()
             Application.DoEvents()
@@ -558,7 +561,7 @@ Public Class FormSH_3
     ''' </summary>
     Private Sub InsertRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
 
-        If Data_Row_Id >= 0 Then
+        If Data_Row_Id >= 0 AndAlso Not grd__reg_FormSH2.Rows(Data_Row_Id).IsNewRow Then
             If MessageBox.Show("هل تريد إضافة اقرار جديد عن" & vbCrLf & NullToString(grd__reg_FormSH2.Rows(Data_Row_Id).Cells(1).Value).Trim & "", _accountof, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 grd__reg_FormSH2.Rows.Insert(Data_Row_Id + 1, 1)
             End If
