@@ -506,8 +506,8 @@ Public Class RegisterMBP_3
     ''' <summary>
     ''' After confirmation, reads the record id from cell 0 of the dvCount row, and only an id
     ''' greater than 0 reaches DeleteRec. On success the grid reloads; on failure ClsMain.AkhtaEmsh
-    ''' is shown. Any exception inside the Try, including one from dvCount being -1, is dropped
-    ''' without a message.
+    ''' is shown. Any exception inside the Try, including one from dvCount being -1, closes the
+    ''' wait window and shows ClsMain.AkhtaEmsh as well.
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteRowToolStripMenuItem.Click
         If MessageBox.Show("Do you want to delete the selected record?", ClsMain.TblTxt, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -534,7 +534,10 @@ Public Class RegisterMBP_3
                     End If
                 End If
             Catch ex As Exception
-
+                If R2 IsNot Nothing AndAlso Not R2.IsDisposed Then
+                    R2.Close()
+                End If
+                MessageBox.Show(ClsMain.AkhtaEmsh, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             R2.Dispose()
             Application.DoEvents()
@@ -546,7 +549,7 @@ Public Class RegisterMBP_3
     ''' row.
     ''' </summary>
     Private Sub InsertToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InsertRowToolStripMenuItem.Click
-        If dvCount >= 0 Then
+        If dvCount >= 0 AndAlso Not Me.grd__reg_FormCHG4.Rows(dvCount).IsNewRow Then
             If MessageBox.Show(ClsMain.Do_Add_lineUp & ClsUtility.NullToString(Me.grd__reg_FormCHG4.Rows(dvCount).Cells(0).Value).Trim & ClsMain.Do_Add_lineDown, ClsMain.TblTxt, MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk) = Windows.Forms.DialogResult.Yes Then
                 Me.grd__reg_FormCHG4.Rows.Insert(dvCount + 1, 1)
             End If
