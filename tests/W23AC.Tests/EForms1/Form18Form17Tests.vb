@@ -69,6 +69,30 @@ Namespace EForms1
         End Sub
 
         <Fact>
+        Public Sub Form17XmlHoldsAnAdviserNameWithAnAmpersand()
+            Launch(Main, "ITRRIT_Form17")
+            Dim frm = Opened(Of frm_Form17)()
+            Field(Of TextBox)(frm, "txtBCIN").Text = "U12345MH2020PTC123456"
+            Field(Of TextBox)(frm, "txtfinadvisName").Text = "Shah & Co"
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump(2000)
+            Dim temp = Path.Combine(Application.StartupPath, "TempDoc")
+            Dim before = If(Directory.Exists(temp), Directory.GetFiles(temp, "XBRLFile*.xml").ToList(), New List(Of String))
+            Field(Of Button)(frm, "btnsubmit").PerformClick()
+            Pump(2000)
+            Dim made = Directory.GetFiles(temp, "XBRLFile*.xml").Except(before).ToList()
+            Try
+                Dim doc As New XmlDocument
+                doc.Load(Assert.Single(made))
+                Assert.Equal("Shah & Co", doc.DocumentElement.SelectSingleNode("//*[local-name()='finadvisName']").InnerText)
+            Finally
+                For Each f In made
+                    File.Delete(f)
+                Next
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub Form8CompanyDocumentsSaveHasItsBusinessObject()
             Launch(Main, "ITRRIT_Form8")
             Dim frm = Opened(Of frm_Form8)()
