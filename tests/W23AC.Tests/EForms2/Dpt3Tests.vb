@@ -88,5 +88,28 @@ Namespace EForms2
             File.Delete(xml)
             gg_MdiMain = Nothing
         End Sub
+
+        <Fact>
+        Public Sub Dpt3XmlHoldsABankNameWithAnAmpersand()
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            main.Show()
+            GetType(MdiMain).GetMethod("DpT3_checkandwork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            Pump()
+            Dim f = main.MdiChildren.OfType(Of FORMDPT_3)().Single()
+            m_UnderTest.Add(f)
+            Member(Of TextBox)(f, "txtDPT_20").Text = "Punjab & Sind Bank"
+            Member(Of Button)(f, "btn_save").PerformClick()
+            Pump()
+            Dim xml = Path.Combine(Application.StartupPath, "INTERBANK_XML", Date.Now.ToString("ddMMyyyy"), "UTG.xml")
+            If File.Exists(xml) Then File.Delete(xml)
+            Member(Of TextBox)(f, "txtasof9").Text = "1"
+            Pump()
+            Dim written = Global.System.Xml.Linq.XDocument.Load(xml)
+            File.Delete(xml)
+            Assert.Equal("Punjab & Sind Bank", written.Descendants("DPT_20").Single().Value)
+            gg_MdiMain = Nothing
+        End Sub
     End Class
 End Namespace
