@@ -76,5 +76,40 @@ Namespace EForms2
                 File.Delete(w)
             Next
         End Sub
+
+        <Fact>
+        Public Sub Mgt15XmlKeepsAnAmpersandTypedInAnAnswer()
+            Dim f As New FormMGT_15vb
+            f.SendOption(0)
+            Open(f)
+            For Each n In {"Txt_Dateofissue", "dtp_StrartDate", "dtp_EndDate"}
+                Field(Of DateTimePicker)(f, n).Value = If(n = "dtp_EndDate", New Date(2023, 10, 2), New Date(2023, 9, 30))
+                Field(Of DateTimePicker)(f, n).Checked = True
+            Next
+            Field(Of TextBox)(f, "txt_VenueCompany").Text = "Hall A & B, Mumbai"
+            Field(Of RadioButton)(f, "Reb_AGM_No").Checked = True
+            Field(Of TextBox)(f, "Txt_Member").Text = "12"
+            Field(Of RadioButton)(f, "rubqoioum").Checked = True
+            For Each n In {"Txt_Busseness", "Txt_Particular", "Txt_Respect", "Txt_Summary", "Txt_Com"}
+                Field(Of TextBox)(f, n).Text = "None"
+            Next
+            Field(Of Button)(f, "btn_save").PerformClick()
+            Assert.Contains(m_Closed, Function(m) m.Contains("Record saved successfully."))
+            ' Generate writes its XML under Temp_Form\MGT15 before asking where the PDF goes (closed here).
+            Dim folder = Path.Combine(Application.StartupPath, "Temp_Form", "MGT15")
+            Directory.CreateDirectory(folder)
+            Dim before = Directory.GetFiles(folder)
+            Field(Of Button)(f, "btn_GeneratePDF").PerformClick()
+            Pump(2000)
+            Dim made = Directory.GetFiles(folder).Except(before).ToList()
+            Try
+                Dim xml = Global.System.Xml.Linq.XDocument.Load(made.Single()).Root
+                Assert.Equal("Hall A & B, Mumbai", xml.Element("lblAnnualMe").Value)
+            Finally
+                For Each w In made
+                    File.Delete(w)
+                Next
+            End Try
+        End Sub
     End Class
 End Namespace
