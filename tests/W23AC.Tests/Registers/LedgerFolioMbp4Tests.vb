@@ -118,5 +118,32 @@ Namespace Registers
             Assert.True(IO.File.Exists(pdf), String.Join(" | ", Messages))
             Assert.Contains("(This is to certify that S Menon is the registered holder of 100 fully paid-up shares", IO.File.ReadAllText(pdf))
         End Sub
+        <Fact>
+        Public Sub CertificatePrintLeavesNoWorkingCopyOfTheTemplateInTheExportFolder()
+            Dim capital = SaveClassOnScreen("Equity A")
+            OnFolioSetting(capital, Sub(dialog) SetFolio(dialog, "F001", "7", "1"))
+            ApplyOnScreen("S Menon", "A-1", "100", "1000", "600", "400")
+            AllotOnScreen("BM-1")
+            Dim frm = OpenChild(New frm_LedgerFolio)
+            frm.Sendoption("Update", 0)
+            frm.Show()
+            Member(Of WebControl.WebCombo)(frm, "cmb_CategoryOfShare").SelectedIndex = 1
+            Pump()
+            Dim grid = Member(Of DataGridView)(frm, "grd_LedgerFolio")
+            grid.CurrentCell = grid.Rows(0).Cells(1)
+            frm.GetType().GetMethod("grd_LedgerFolio_CellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {grid, New DataGridViewCellEventArgs(1, 0)})
+            grid.Rows(0).Cells(0).Value = True
+            IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Report"))
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Report", "ShareCertificate.rtf"), IO.Path.Combine(Application.StartupPath, "Report", "ShareCertificate.rtf"), True)
+            Dim export = IO.Path.Combine(Application.StartupPath, "reportexport")
+            Dim filled = IO.Path.Combine(export, "ShareCertificate.rtf")
+            If IO.File.Exists(filled) Then IO.File.Delete(filled)
+            Dim before = If(IO.Directory.Exists(export), IO.Directory.GetFiles(export), New String() {})
+            ' The save dialog that follows is closed unanswered.
+            Member(Of Button)(frm, "btn_GenerateCertificate").PerformClick()
+            Pump()
+            ' The filled certificate is the one file the print adds; the template's working copy is gone.
+            Assert.Equal({filled}, IO.Directory.GetFiles(export).Except(before).ToArray())
+        End Sub
     End Class
 End Namespace
