@@ -111,6 +111,12 @@ Public Class Cls_trsnferMGT1
                         Me.rtfTree = New RtfTree()
                         Dim loadCode As Integer = Me.rtfTree.LoadRtfFile(tempFilePath)
                     Catch ex As Exception
+                        Throw
+                    Finally
+                        Try
+                            File.Delete(tempFilePath)
+                        Catch ex2 As Exception
+                        End Try
                     End Try
                     Dim fieldInfo As Hashtable = New Hashtable()
                     Try
