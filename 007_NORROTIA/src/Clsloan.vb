@@ -109,7 +109,12 @@ Public Class Clsloan
                         ' The tree is loaded from the copy, not from the template.
                         Dim x = rtft.LoadRtfFile(opath & "/" & ss)
                     Catch ex As Exception
-
+                        Throw
+                    Finally
+                        Try
+                            IO.File.Delete(opath & "/" & ss)
+                        Catch ex2 As Exception
+                        End Try
                     End Try
 
                     ' Year headings are taken from the end of ds.Tables(0): with three rows,
@@ -184,13 +189,13 @@ Public Class Clsloan
                                     ' through UtilHelper.truncateMoney. The same rule is used for
                                     ' amo_tot_ofcredit, amo_financial_payable and
                                     ' total_committed_facilities.
-                                    If CDbl(checknull(ds.Tables(0).Rows(val)("site_dfcharge")).ToString().Trim()) <> 0.00 Then
+                                    If Conversion.Val(checknull(ds.Tables(0).Rows(val)("site_dfcharge")).ToString().Trim()) <> 0.00 Then
                                         setnodetext(CType(collection(4), RtfTreeNode), CStr(UtilHelper.truncateMoney(checknull(ds.Tables(0).Rows(val)("site_dfcharge")))))
                                     Else
                                         setnodetext(CType(collection(4), RtfTreeNode), "")
                                     End If
                                 ElseIf collection(0).InnerText = "amo_tot_ofcredit" Then
-                                    If CDbl(checknull(ds.Tables(0).Rows(val)("amo_tot_ofcredit")).ToString().Trim()) <> 0.00 Then
+                                    If Conversion.Val(checknull(ds.Tables(0).Rows(val)("amo_tot_ofcredit")).ToString().Trim()) <> 0.00 Then
                                         setnodetext(CType(collection(4), RtfTreeNode), CStr(UtilHelper.truncateMoney(checknull(ds.Tables(0).Rows(val)("amo_tot_ofcredit")))))
                                     Else
                                         setnodetext(CType(collection(4), RtfTreeNode), "")
@@ -198,7 +203,7 @@ Public Class Clsloan
                                 ElseIf collection(0).InnerText = "amo_int_payable" Then
                                     setnodetext(CType(collection(4), RtfTreeNode), CStr(ds.Tables(0).Rows(val)("amo_int_payable")))
                                 ElseIf collection(0).InnerText = "amo_financial_payable" Then
-                                    If CDbl(checknull(ds.Tables(0).Rows(val)("amo_financial_payable")).ToString().Trim()) <> 0.00 Then
+                                    If Conversion.Val(checknull(ds.Tables(0).Rows(val)("amo_financial_payable")).ToString().Trim()) <> 0.00 Then
                                         setnodetext(CType(collection(4), RtfTreeNode), CStr(UtilHelper.truncateMoney(checknull(ds.Tables(0).Rows(val)("amo_financial_payable")))))
                                     Else
                                         setnodetext(CType(collection(4), RtfTreeNode), "")
@@ -214,7 +219,7 @@ Public Class Clsloan
                                 ElseIf collection(0).InnerText = "rep_det_lea_sun" Then
                                     setnodetext(CType(collection(4), RtfTreeNode), CStr(ds.Tables(0).Rows(val)("rep_det_lea_sun")))
                                 ElseIf collection(0).InnerText = "total_committed_facilities" Then
-                                    If CDbl(checknull(ds.Tables(0).Rows(val)("total_committed_facilities")).ToString().Trim()) <> 0.00 Then
+                                    If Conversion.Val(checknull(ds.Tables(0).Rows(val)("total_committed_facilities")).ToString().Trim()) <> 0.00 Then
                                         setnodetext(CType(collection(4), RtfTreeNode), CStr(UtilHelper.truncateMoney(checknull(ds.Tables(0).Rows(val)("total_committed_facilities")))))
                                     Else
                                         setnodetext(CType(collection(4), RtfTreeNode), "")
