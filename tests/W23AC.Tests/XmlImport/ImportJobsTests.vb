@@ -109,5 +109,22 @@ Namespace XmlImport
             Assert.True(File.Exists(Path.Combine(folder, "Warehouse.zip")))
             Assert.Contains(m_Messages, Function(m) m.StartsWith("Import terminato"))
         End Sub
+
+        <Fact>
+        Public Sub Form23ACManyFilesImportSaysWhenItBreaksOff()
+            ' The chosen folder holds a zip whose file is no well-formed XML: the import stops there.
+            Dim folder As String = Path.Combine(m_Folder, "Broken")
+            Directory.CreateDirectory(folder)
+            Using zip = Compression.ZipFile.Open(Path.Combine(folder, "Broken.zip"), Compression.ZipArchiveMode.Create)
+                Using w As New StreamWriter(zip.CreateEntry("Art62.xml").Open())
+                    w.Write("<ART62_DATI><unclosed></ART62_DATI>")
+                End Using
+            End Using
+            m_PickFile = folder
+            Call New cls_ImportForm23AC().ImportDataFromMultipleFiles() ' as its menu item (M6:578)
+            Pump(300)
+            Assert.Contains(m_Messages, Function(m) m.StartsWith("Import interrotto"))
+            Assert.DoesNotContain(m_Messages, Function(m) m.StartsWith("Import terminato"))
+        End Sub
     End Class
 End Namespace
