@@ -8,7 +8,7 @@ Partial Public Class formAOC4
 
     ''' <summary>
     ''' Wait form shown while a database delete runs; the delete methods create it, show it, and
-    ''' close it again only after the delete call returns True.
+    ''' close it again once the delete call returns, whether or not it succeeds.
     ''' </summary>
     Dim WaitObj As frm_wait
     Dim objBll As W23ACBLL.AOC4_BLL
@@ -33,9 +33,9 @@ Partial Public Class formAOC4
         RowIndexArr = New ArrayList
         Dim _SCROW As Integer
         Dim CountSelectedRows As Integer
-        ' The range to delete starts at the active cell's row and runs for as many rows as the
-        ' selection holds. For example, active row 5 with 3 rows selected covers rows 5, 6 and 7.
-        _SCROW = Me.oSpreadsheet.ActiveCell.Row
+        ' The range to delete starts at the selection's top row and runs for as many rows as the
+        ' selection holds. For example, top row 5 with 3 rows selected covers rows 5, 6 and 7.
+        _SCROW = Me.oSpreadsheet.Selection.Row
         CountSelectedRows = Me.oSpreadsheet.Selection.Rows.Count
         ' Rows 1 and 2 never take this path; clicking there only shows the save-first message.
         If _SCROW > 2 Then
@@ -100,18 +100,25 @@ Partial Public Class formAOC4
             Application.DoEvents()
             ' A fresh error object is handed to each delete call, so no earlier failure is reused.
             ExError = BrasatiaException.BrasatiaException.getNewObject
-            ' The refresh, the closing of the wait form and the done message happen only when the
-            ' delete returns True. On False, none of these run.
-            If objBll.DeleteRecEx(RowId, gfLN, ExError) = True Then
-                Call RefreshRecord()
-                ' DoEvents after Close lets the wait form disappear before the modal message box
-                ' appears.
-                WaitObj.Close()
-                Application.DoEvents()
-                MessageBox.Show(Constants.DeleteDoneMsg, Global_Renamed.gMsgCaption, MessageBoxButtons.OK,
-                                MessageBoxIcon.Information)
-
-            End If
+            ' The refresh and the done message happen only when the delete returns True. On False
+            ' or an error, the wait form is closed and a failure message is shown instead.
+            Try
+                If objBll.DeleteRecEx(RowId, gfLN, ExError) = True Then
+                    Call RefreshRecord()
+                    ' DoEvents after Close lets the wait form disappear before the modal message box
+                    ' appears.
+                    WaitObj.Close()
+                    Application.DoEvents()
+                    MessageBox.Show(Constants.DeleteDoneMsg, Global_Renamed.gMsgCaption, MessageBoxButtons.OK,
+                                    MessageBoxIcon.Information)
+                Else
+                    WaitObj.Close()
+                    MessageBox.Show("The selected records could not be deleted.", Global_Renamed.gMsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            Catch ex As Exception
+                If Not WaitObj.IsDisposed Then WaitObj.Close()
+                MessageBox.Show(ex.Message, Global_Renamed.gMsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
             Exit Sub
         ElseIf RowIndexArr.Count > 0 Then
             RefreshRecord()
@@ -152,14 +159,23 @@ Partial Public Class formAOC4
             WaitObj.Show()
             Application.DoEvents()
             ExError = BrasatiaException.BrasatiaException.getNewObject
-            ' Only a True result removes the rows from oSpreadsheet2 and closes the wait form.
-            If objBll.DeleteRecEx2(RowId, gfLN, ExError) = True Then
-                RefreshHardDeleteRecord2()
-                WaitObj.Close()
-                Application.DoEvents()
-                MessageBox.Show(Constants.DeleteDoneMsg, Global_Renamed.gMsgCaption, MessageBoxButtons.OK,
-                               MessageBoxIcon.Information)
-            End If
+            ' Only a True result removes the rows from oSpreadsheet2; the wait form is closed in
+            ' every case.
+            Try
+                If objBll.DeleteRecEx2(RowId, gfLN, ExError) = True Then
+                    RefreshHardDeleteRecord2()
+                    WaitObj.Close()
+                    Application.DoEvents()
+                    MessageBox.Show(Constants.DeleteDoneMsg, Global_Renamed.gMsgCaption, MessageBoxButtons.OK,
+                                   MessageBoxIcon.Information)
+                Else
+                    WaitObj.Close()
+                    MessageBox.Show("The selected records could not be deleted.", Global_Renamed.gMsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            Catch ex As Exception
+                If Not WaitObj.IsDisposed Then WaitObj.Close()
+                MessageBox.Show(ex.Message, Global_Renamed.gMsgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
 
 
             Exit Sub
@@ -200,7 +216,7 @@ Partial Public Class formAOC4
         RowIndexArr = New ArrayList
         Dim _SCROW As Integer
         Dim CountSelectedRows As Integer
-        _SCROW = Me.oSpreadsheet2.ActiveCell.Row
+        _SCROW = Me.oSpreadsheet2.Selection.Row
         CountSelectedRows = Me.oSpreadsheet2.Selection.Rows.Count
         If _SCROW > 2 Then
 
@@ -210,7 +226,7 @@ Partial Public Class formAOC4
                     Dim RedId As Integer
                     Dim RowIndex As Integer
                     ' Collects ids from column Y and indexes for the selected block starting at
-                    ' the active row. For example, active row 12 with 2 rows selected covers rows
+                    ' its top row. For example, top row 12 with 2 rows selected covers rows
                     ' 12 and 13.
                     For rowIndex = _SCROW To (CountSelectedRows + _SCROW - 1)
                         RedId = FixDBNull(Me.oSpreadsheet2.ActiveSheet.Range("Y" & rowIndex).Value, "B")
@@ -244,7 +260,7 @@ Partial Public Class formAOC4
             ' Nothing happens unless column A of the clicked row has non-blank text.
             If FixDBNull(Me.oSpreadsheet.ActiveSheet.Range("A" & Me.oSpreadsheet.ActiveCell.Row).Value).Trim.Length > 0 Then
 
-                If FixDBNull(CType(Me._FB_8_LossAllowFC, TextBox).Text).Trim.Length > 0 And FixDBNull(CType(Me._FB_8_LossAllowFC,
+                If FixDBNull(CType(Me._FB_8_LossAllowFC, TextBox).Text).Trim.Length > 0 And FixDBNull(CType(Me._ND_3_LossAllowFC,
                                                                                        TextBox).Text).Trim.Length > 0 Then
 
 
@@ -409,28 +425,28 @@ Partial Public Class formAOC4
         ' Rows 3 to 9 of this grid show tooltips C3 to C9. Row 10 has no action, and rows from 11
         ' down open the date-type dialog instead.
         If Me.oSpreadsheet1.ActiveCell.Row = 3 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            ' The balloon is anchored to oSpreadsheet, as passed here, so the offsets are measured
+            ' The balloon is anchored to oSpreadsheet1, as passed here, so the offsets are measured
             ' from that control.
-            PopupBalloon(Constants.lblTooltip_C3, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C3, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet1.ActiveCell.Row = 4 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C4, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C4, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet1.ActiveCell.Row = 5 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C5, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C5, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet1.ActiveCell.Row = 6 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C6, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C6, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
 
         If Me.oSpreadsheet1.ActiveCell.Row = 7 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C7, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C7, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet1.ActiveCell.Row = 8 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C8, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C8, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet1.ActiveCell.Row = 9 And Me.oSpreadsheet1.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C9, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C9, Me.oSpreadsheet1, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
 
         ' Columns 2 and 3 from row 11 down both open the same dialog with the option
@@ -458,22 +474,22 @@ Partial Public Class formAOC4
         ' This grid has tooltips only for rows 3 to 8, C3 to C8, and its date-type dialog uses the
         ' plain DateType option.
         If Me.oSpreadsheet2.ActiveCell.Row = 3 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C3, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C3, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet2.ActiveCell.Row = 4 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C4, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C4, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet2.ActiveCell.Row = 5 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C5, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C5, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet2.ActiveCell.Row = 6 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C6, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C6, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet2.ActiveCell.Row = 7 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C7, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C7, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
         If Me.oSpreadsheet2.ActiveCell.Row = 8 And Me.oSpreadsheet2.ActiveCell.Column = 2 Then
-            PopupBalloon(Constants.lblTooltip_C8, Me.oSpreadsheet, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
+            PopupBalloon(Constants.lblTooltip_C8, Me.oSpreadsheet2, ToolTipIcon.Info, Constants.tooltipTitle, 150, 150)
         End If
 
 
