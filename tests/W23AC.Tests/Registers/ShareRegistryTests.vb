@@ -23,6 +23,17 @@ Namespace Registers
             Assert.Equal("Equity A", list.Items(0).SubItems(3).Text)
         End Sub
         <Fact>
+        Public Sub AuthorisedCapitalSavedAgainAfterAChangeUpdatesTheClassItShows()
+            Dim frm = SaveClassOnScreen("Equity A")
+            Field(Of WebControl.WebTextBox)(frm, "txt_Noofshares").Text = "2000"
+            Field(Of DateTimePicker)(frm, "dtp_MeetingDate").Checked = True
+            Field(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Dim saved = Rows("SELECT * FROM AuthCapitalMaster")
+            Assert.Equal(1, saved.Rows.Count)
+            Assert.Equal(2000.0, CDbl(saved.Rows(0)("NoofShare")))
+        End Sub
+        <Fact>
         Public Sub FolioSettingFromTheAuthorisedCapitalIsSavedAsNewAndReopensForUpdate()
             Dim capital = SaveClassOnScreen("Equity A")
             OnFolioSetting(capital, Sub(dialog)
