@@ -107,5 +107,20 @@ Namespace Registers
             Pump()
             Assert.Equal("L Menon", CStr(Rows("SELECT Namegard FROM Trns_AdditionalDetails").Rows.Cast(Of DataRow).Single()(0)))
         End Sub
+        <Fact>
+        Public Sub AddDetailSavedTwiceOnOneScreenKeepsOneRow()
+            SaveAllotment()
+            Assert.True(New W23ACDALC.BaseDALC(1).Delete("INSERT INTO ShareLedgerFolio (AuthcapialMasterId, ApplicantMasterId, FolioNo, Delflag) VALUES (1, 1, 'F001', 0)", BrasatiaException.BrasatiaException.getNewObject()))
+            Dim frm = AddDetailFor("S Menon")
+            Member(Of WebTextBox)(frm, "Txt_consi").Text = "K Menon"
+            Member(Of WebTextBox)(frm, "Txt_noshrrek").Text = "25"
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Member(Of WebTextBox)(frm, "Txt_consi").Text = "L Menon"
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal("L Menon", CStr(Rows("SELECT Namegard FROM Trns_AdditionalDetails").Rows.Cast(Of DataRow).Single()(0)))
+        End Sub
+
     End Class
 End Namespace
