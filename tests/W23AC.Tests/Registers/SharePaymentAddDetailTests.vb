@@ -122,5 +122,22 @@ Namespace Registers
             Assert.Equal("L Menon", CStr(Rows("SELECT Namegard FROM Trns_AdditionalDetails").Rows.Cast(Of DataRow).Single()(0)))
         End Sub
 
+        <Fact>
+        Public Sub AddDetailSavedBeforeAHolderIsPickedWritesNothing()
+            SaveAllotment()
+            Dim frm = Open(New fmAdddetail)
+            frm.Show()
+            Dim classes = Member(Of WebCombo)(frm, "cmb_CategoryOfShare")
+            For i As Integer = 1 To 40
+                Pump()
+                If classes.Items.Count > 1 Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            classes.SelectedIndex = 1
+            Member(Of WebTextBox)(frm, "Txt_consi").Text = "K Menon"
+            Member(Of Button)(frm, "btn_save").PerformClick()
+            Pump()
+            Assert.Equal(0, Rows("SELECT * FROM Trns_AdditionalDetails").Rows.Count)
+        End Sub
     End Class
 End Namespace
