@@ -91,6 +91,22 @@ Namespace EForms1
             Assert.Contains("DirectorName;", page.Controls.OfType(Of TextBox)().Select(Function(t) CStr(t.Tag)))
         End Sub
 
+        <Fact>
+        Public Sub DIR12AppointmentLetterTakesTheTypedNameInTheCaseChosenBesideIt()
+            ' A name row, keyed name#bookmark#format|kind.
+            Dim frm As New frm_Appointmentdir12
+            m_UnderTest.Add(frm)
+            frm.SendOption(New Hashtable From {{"Director name#DirectorName#DirectorCase|lbl", ""}}, New ArrayList)
+            frm.Show()
+            Pump()
+            Dim page = Field(Of TabPage)(frm, "TabPage2")
+            page.Controls.OfType(Of TextBox)().Single(Function(t) CStr(t.Tag) = "DirectorName").Text = "ravi kumar"
+            page.Controls.OfType(Of WebControl.WebCombo)().Single().Text = "UPPER CASE"
+            Field(Of Button)(frm, "btn_print").PerformClick()
+            Pump()
+            Assert.Equal("RAVI KUMAR", Field(Of Hashtable)(frm, "BookmarkValueList")("DirectorName"))
+        End Sub
+
         ''' <summary>The templates ship beside the exe, which under the test runner is the runner's folder.</summary>
         Private Shared Sub CopyShipped(ParamArray folders As String())
             For Each folder In folders
