@@ -45,6 +45,7 @@ Public Class frm_ExportList
     Private Sub Show_BListOf_Minuts()
         vDS_BM = New DataSet
 
+        vBoard = ""
         btn_Delete.Enabled = False
         Dim vSql As String
         Dim no As Integer = 0
@@ -145,7 +146,7 @@ Public Class frm_ExportList
     ''' </summary>
     Private Sub DeleteRecord(ByVal vId As Integer)
         If vId > 0 Then
-            If MessageBox.Show("¿Desea eliminar el registro seleccionado?", Login.AppName & " - Registro (" & Convert.ToString(Me.lvw_BoardMasterList.FocusedItem.Text) & ")", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If MessageBox.Show("¿Desea eliminar el registro seleccionado?", Login.AppName & " - Registro (" & Convert.ToString(vId) & ")", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 vBLL_BoardMeeting_Word = New W23ACBLL.BoardMeeting_Word_BLL
                 vError = BrasatiaException.BrasatiaException.getNewObject
                 If vBLL_BoardMeeting_Word.DeleteDb_Data(vId, vError, Login.Server) Then
