@@ -29,6 +29,19 @@ Namespace Meetings
             Assert.Empty(list.Items)
         End Sub
 
+        ' Company 1's list leaves out company 10's meetings, whose id only starts with the same digit.
+        <Fact>
+        Public Sub BoardMeetingListLeavesOutACompanyWhoseIdStartsTheSame()
+            SeedMeetings()
+            Exec("INSERT INTO BoardMeeting (CompanyCode, BoardMeeting_Place) VALUES ('10', 'Company ten')")
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim f As New frm_BoardMeetingList
+            f.Sendoption()
+            Shown(f)
+            Assert.Equal({"Mumbai"}, Texts(Field(Of ListView)(f, "lvw_BoardMasterList"), 3))
+        End Sub
+
         <Fact>
         Public Sub ExportListShowsTheCompanysMeetingsAndDeletes()
             SeedMeetings()
