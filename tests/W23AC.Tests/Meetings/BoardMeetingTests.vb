@@ -42,6 +42,26 @@ Namespace Meetings
             Assert.Equal({"Mumbai"}, Texts(Field(Of ListView)(f, "lvw_BoardMasterList"), 3))
         End Sub
 
+        ' Enter deletes the clicked meeting; pressed again after the list reloads, it has no meeting to
+        ' delete and only warns, keeping the other meeting.
+        <Fact>
+        Public Sub BoardMeetingListEnterAfterADeleteActsOnNoDeletedMeeting()
+            SeedMeetings()
+            Exec("INSERT INTO BoardMeeting (CompanyCode, BoardMeeting_Place) VALUES ('1', 'Pune')")
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim f As New frm_BoardMeetingList
+            f.Sendoption()
+            Shown(f)
+            Dim list = Field(Of ListView)(f, "lvw_BoardMasterList")
+            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(3).Text = "Mumbai").Focused = True
+            Run(f, "lvw_BoardMasterList_Click", list, EventArgs.Empty)
+            Run(f, "lvw_BoardMasterList_KeyDown", list, New KeyEventArgs(Keys.Enter))
+            Assert.Equal({"Pune"}, Texts(list, 3))
+            Run(f, "lvw_BoardMasterList_KeyDown", list, New KeyEventArgs(Keys.Enter))
+            Assert.Equal({"Pune"}, Texts(list, 3))
+        End Sub
+
         <Fact>
         Public Sub ExportListShowsTheCompanysMeetingsAndDeletes()
             SeedMeetings()
