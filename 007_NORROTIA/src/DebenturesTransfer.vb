@@ -538,8 +538,8 @@ Public Class DebenturesTransfer
 
     End Sub
     ''' <summary>
-    ''' Collects the rows from the active cell down through the selection's row count. For example,
-    ''' active row 31 with two rows selected gives rows 31 and 32, and Ids 12 and 15 in column A
+    ''' Collects the rows from the selection's top row down through its row count. For example,
+    ''' top row 31 with two rows selected gives rows 31 and 32, and Ids 12 and 15 in column A
     ''' become "12,15". Rows with no positive Id are still listed, so unsaved rows are removed from
     ''' the sheet only.
     ''' </summary>
@@ -547,7 +547,7 @@ Public Class DebenturesTransfer
         tag_Nam = ""
         debenArray = New ArrayList()
 
-        Dim rowCount As Integer = AxSpreadsheet1.ActiveCell.Row
+        Dim rowCount As Integer = AxSpreadsheet1.Selection.Row
         Dim calc_array As Integer = AxSpreadsheet1.Selection.Rows.Count
         ' Only rows after 27 can be deleted; a click at row 27 or above is refused with an error
         ' message.
