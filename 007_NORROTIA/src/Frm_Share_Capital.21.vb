@@ -28,14 +28,14 @@ Partial Public Class Frm_Share_Capital
         Dim noOfRows As Integer
         arrIdList = New ArrayList
         arrRowList = New ArrayList
-        iRow = Me.sptable.ActiveCell.Row
+        iRow = Me.sptable.Selection.Row
         noOfRows = Me.sptable.Selection.Rows.Count
-        ' Rows 1 to 7 cannot be deleted, so the active cell must lie below them.
+        ' Rows 1 to 7 cannot be deleted, so the selection must start below them.
         If iRow > 7 Then
             Dim result As DialogResult = MessageBox.Show(m_rm.GetString("str_MsgConfirmDeleteRow"), g_sCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button2)
             If result = Windows.Forms.DialogResult.Yes Then
                 Dim iCount As Integer
-                ' The range starts at the active row and spans the selected row count; active row
+                ' The range starts at the selection's top row and spans its row count; top row
                 ' 9 with 3 selected rows covers rows 9, 10 and 11.
                 For iCount = iRow To iRow + noOfRows - 1
                     Dim id As Integer
