@@ -137,18 +137,18 @@ Partial Public Class Frm_genrateMGT7
     End Sub
 
     ''' <summary>
-    ''' Treats the selection as a contiguous block starting at the active cell's row. Each row's id
+    ''' Treats the selection as a contiguous block starting at its top row. Each row's id
     ''' goes to DeleteId only when it is positive, and every row number goes to intDeleteId. For
-    ''' example, an active row of 3 with 2 rows selected visits rows 3 and 4.
+    ''' example, a top row of 3 with 2 rows selected visits rows 3 and 4.
     ''' </summary>
     Private Sub DeleteMutipleMemberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMutipleMemberToolStripMenuItem.Click, __n6c166939bbd94a6b63f83d11.Click
         DeleteId = New ArrayList()
         intDeleteId = New ArrayList()
 
-        Dim ab As Integer = Me.spr_membersfromannualgenmtg.ActiveCell.Row
+        Dim ab As Integer = Me.spr_membersfromannualgenmtg.Selection.Row
         Dim bb As Integer = Me.spr_membersfromannualgenmtg.Selection.Rows.Count
 
-        ' An active row of 0 or less counts as no selection and only shows the no-row message.
+        ' A top row of 0 or less counts as no selection and only shows the no-row message.
         If (ab > 0) Then
             Dim res As DialogResult = MessageBox.Show(Constants.MsgAddRowUp, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
             If (res = vbYes) Then
@@ -213,13 +213,13 @@ Partial Public Class Frm_genrateMGT7
 
     ''' <summary>
     ''' Same block selection as the member delete, applied to the penalty sheet: ids are read from
-    ''' the Constants.colpaId column, and rows are collected from the active row for the selection's
+    ''' the Constants.colpaId column, and rows are collected from the selection's top row for its
     ''' row count.
     ''' </summary>
     Private Sub DeleteMultiplePanalityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultiPanalityToolStripMenuItem.Click, __n65d0cdc55364cc2d9439ebcf.Click
         panalityDeleteId = New ArrayList()
         intPanalityDeleteId = New ArrayList()
-        Dim ab As Integer = Me.spr_detailofpenalty.ActiveCell.Row
+        Dim ab As Integer = Me.spr_detailofpenalty.Selection.Row
         Dim bb As Integer = Me.spr_detailofpenalty.Selection.Rows.Count
         If (ab > 0) Then
             Dim res As DialogResult = MessageBox.Show(Constants.MsgAddRowUp, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -279,7 +279,7 @@ Partial Public Class Frm_genrateMGT7
     Private Sub DeleteMultipleDetailcomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMultipleDetailcomToolStripMenuItem.Click, __n2d8a2f07b3508ed650e91220.Click
         detailComDeleteId = New ArrayList()
         intdetailComDeleteId = New ArrayList()
-        Dim ab As Integer = Me.dg_detailofcomplnc.ActiveCell.Row
+        Dim ab As Integer = Me.dg_detailofcomplnc.Selection.Row
         Dim bb As Integer = Me.dg_detailofcomplnc.Selection.Rows.Count
         If (ab > 0) Then
             Dim res As DialogResult = MessageBox.Show(Constants.MsgAddRowUp, Utility.MessageHeader, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
