@@ -188,16 +188,14 @@ Public Class ClsInvest
 
                                 ElseIf li(1).get_Text = "BB01" Then
 
-                                    ' A zero value leaves the cell blank. An empty or null value
-                                    ' gives CDbl(""), which throws, so the catch below leaves the
-                                    ' cell unchanged.
-                                    If CDbl(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "").ToString.Trim) <> 0 Then 'Outstandig accrued
+                                    ' A zero, empty or null value leaves the cell blank.
+                                    If Val(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "").ToString.Trim) <> 0 Then 'Outstandig accrued
                                         RtfHelper.SetValueToNode(li(3), UtilHelper.TruncateMinusSign(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "")))
                                     Else
                                         RtfHelper.SetValueToNode(li(3), "")
                                     End If
                                 ElseIf li(1).get_Text = "BB0102" Then
-                                    If CDbl(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "").ToString.Trim) <> 0 Then 'Outstandig accrued
+                                    If Val(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "").ToString.Trim) <> 0 Then 'Outstandig accrued
                                         RtfHelper.SetValueToNode(li(3), UtilHelper.TruncateMinusSign(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(34), "")))
                                     Else
                                         RtfHelper.SetValueToNode(li(3), "")
@@ -228,8 +226,8 @@ Public Class ClsInvest
                                     RtfHelper.SetValueToNode(li(3), CStr(ds.Tables(Constants.DataType_Details).Rows(n).Item(45))) 'Capital Commiment
                                 ElseIf li(1).get_Text = "BB14" Then
                                     ' Same rule as BB01, applied to column 46: zero gives a blank,
-                                    ' and empty input throws and is skipped.
-                                    If CDbl(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(46), "").ToString.Trim) <> 0 Then 'Total Number
+                                    ' and empty input gives a blank too.
+                                    If Val(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(46), "").ToString.Trim) <> 0 Then 'Total Number
                                         RtfHelper.SetValueToNode(li(3), UtilHelper.TruncateMinusSign(DataHelper.IfNull(ds.Tables(Constants.DataType_Details).Rows(n)(46), "")))
                                     Else
                                         RtfHelper.SetValueToNode(li(3), "")
