@@ -188,9 +188,9 @@ Public Class Clssh2
                                     Write_XbrlData_RTFstring(ar(0), CStr(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_1_TextBlock_REV")))
                                 ElseIf ar.Item(1).DataMargeNode = NodeType.Tag_basic_626_2_NumUnit Then
                                     ' A zero value leaves the tag blank. Any other value is
-                                    ' written with UtilHelper.FormatCurrency. A value that does
-                                    ' not convert to Double throws, and the tag is skipped.
-                                    If CDbl(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_2_NumUnit"), "").ToString.Trim()) <> 0 Then
+                                    ' written with UtilHelper.FormatCurrency. An empty value
+                                    ' counts as zero.
+                                    If Val(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_2_NumUnit"), "").ToString.Trim()) <> 0 Then
                                         Write_XbrlData_RTFstring(ar(0), UtilHelper.FormatCurrency(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_2_NumUnit"), "")))
                                     Else
                                         Write_XbrlData_RTFstring(ar(0), "")
@@ -200,7 +200,7 @@ Public Class Clssh2
                                 ElseIf ar.Item(1).DataMargeNode = NodeType.Tag_basic_626_3_NumUnit Then
                                     ' Same zero-blank rule as the 626_2 NumUnit branch, applied to
                                     ' the 626_3 column.
-                                    If CDbl(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_3_NumUnit"), "").ToString.Trim()) <> 0 Then
+                                    If Val(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_3_NumUnit"), "").ToString.Trim()) <> 0 Then
                                         Write_XbrlData_RTFstring(ar(0), UtilHelper.FormatCurrency(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_3_NumUnit"), "")))
                                     Else
                                         Write_XbrlData_RTFstring(ar(0), "")
@@ -215,7 +215,7 @@ Public Class Clssh2
                                     Write_XbrlData_RTFstring(ar(0), CStr(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_4_Manual")))
                                 ElseIf ar.Item(1).DataMargeNode = NodeType.Tag_basic_626_6_NumUnit Then
                                     ' Same zero-blank rule again, applied to the 626_6 column.
-                                    If CDbl(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_6_NumUnit"), "").ToString.Trim()) <> 0 Then
+                                    If Val(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_6_NumUnit"), "").ToString.Trim()) <> 0 Then
                                         Write_XbrlData_RTFstring(ar(0), UtilHelper.FormatCurrency(CheckNull(RTFXbrl_DS.Tables(0).Rows(count).Item("tag_basic_626_6_NumUnit"), "")))
                                     Else
                                         Write_XbrlData_RTFstring(ar(0), "")
