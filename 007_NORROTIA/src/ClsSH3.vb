@@ -238,16 +238,15 @@ Public Class ClsSh3
                                     ElseIf rtfns(4).[GetType]().ToString = "W23ACBLL.DragDTP_total_children_number_boy_M_1" Then
                                         ' Fields using this pattern are left blank when the
                                         ' value is zero and otherwise go through
-                                        ' UtilHelper.Convert2Ethiopic. If the cell text is not
-                                        ' numeric, CDbl throws and the catch leaves the field
-                                        ' unchanged.
-                                        If CDbl(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_M_1"), "").ToString().Trim()) <> 0 Then
+                                        ' UtilHelper.Convert2Ethiopic. An empty or non-numeric
+                                        ' value counts as zero.
+                                        If Val(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_M_1"), "").ToString().Trim()) <> 0 Then
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), UtilHelper.Convert2Ethiopic(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_M_1"), "")))
                                         Else
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), "")
                                         End If
                                     ElseIf rtfns(4).[GetType]().ToString = "W23ACBLL.DragDTP_total_children_number_girl_F_1" Then
-                                        If CDbl(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_girl_F_1"), "").ToString().Trim()) <> 0 Then
+                                        If Val(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_girl_F_1"), "").ToString().Trim()) <> 0 Then
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), UtilHelper.Convert2Ethiopic(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_girl_F_1"), "")))
                                         Else
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), "")
@@ -255,7 +254,7 @@ Public Class ClsSh3
                                     ElseIf rtfns(4).[GetType]().ToString = "W23ACBLL.DragDTP_total_children_number_boy_total1" Then
                                         ' The type name ends in boy_total1, but the column
                                         ' read is total_children_number_boy_total_1.
-                                        If CDbl(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_total_1"), "").ToString().Trim()) <> 0 Then
+                                        If Val(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_total_1"), "").ToString().Trim()) <> 0 Then
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), UtilHelper.Convert2Ethiopic(NullToValue(dtsetData.Tables(0).Rows(row)("total_children_number_boy_total_1"), "")))
                                         Else
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), "")
@@ -292,7 +291,7 @@ Public Class ClsSh3
                                         ' Uses the same zero-blanking and Convert2Ethiopic
                                         ' rule as the total_children fields, while its
                                         ' neighbours below use plain CStr.
-                                        If CDbl(NullToValue(dtsetData.Tables(0).Rows(row)("child_talk_2"), "").ToString().Trim()) <> 0 Then
+                                        If Val(NullToValue(dtsetData.Tables(0).Rows(row)("child_talk_2"), "").ToString().Trim()) <> 0 Then
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), UtilHelper.Convert2Ethiopic(NullToValue(dtsetData.Tables(0).Rows(row)("child_talk_2"), "")))
                                         Else
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), "")
@@ -301,7 +300,7 @@ Public Class ClsSh3
 
                                         ReplaceBookmark(CType(rtfns(4), RtfTreeNode), CStr(dtsetData.Tables(0).Rows(row)("child_unstable_2")))
                                     ElseIf rtfns(4).[GetType]().ToString = "W23ACBLL.DragDTP_child_take_food_2" Then
-                                        If CDbl(NullToValue(dtsetData.Tables(0).Rows(row)("child_take_food_2"), "").ToString().Trim()) <> 0 Then
+                                        If Val(NullToValue(dtsetData.Tables(0).Rows(row)("child_take_food_2"), "").ToString().Trim()) <> 0 Then
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), UtilHelper.Convert2Ethiopic(NullToValue(dtsetData.Tables(0).Rows(row)("child_take_food_2"), "")))
                                         Else
                                             ReplaceBookmark(CType(rtfns(4), RtfTreeNode), "")
