@@ -244,9 +244,8 @@ Public Class Clssh10
                                     Call A.ec.vzg(lststr1(1), CStr(str + 1))
                                 ElseIf lststr1(0).Tag = "DirNum" Then
                                     ' A zero value leaves the cell blank, and a non-zero one is
-                                    ' shown through NumberToDate. An empty field makes CDbl throw,
-                                    ' and the cell is then left unchanged.
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullno"), "").ToString.Trim) <> 0 Then
+                                    ' shown through NumberToDate. An empty field counts as zero.
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullno"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("Dfullno"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
@@ -262,13 +261,13 @@ Public Class Clssh10
                                     ' nothing between them.
                                     Call A.ec.vzg(lststr1(1), CStr(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_Number") & "" & "" & Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_Pnl")))
                                 ElseIf lststr1(0).Tag = "TDPSH" Then
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_Pnl"), "").ToString.Trim) <> 0 Then
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_Pnl"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_Pnl"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
                                     End If
                                 ElseIf lststr1(0).Tag = "TDNPSH" Then
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_NPnl"), "").ToString.Trim) <> 0 Then
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_NPnl"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(0).Item("tdir_NPnl"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
@@ -290,7 +289,7 @@ Public Class Clssh10
                                 ElseIf lststr1(0).Tag = "TFPSH" Then
                                     ' Same zero-means-blank rule as DirNum, but applied to the
                                     ' per-occurrence row.
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tf_Pnl"), "").ToString.Trim) <> 0 Then
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tf_Pnl"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tf_Pnl"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
@@ -307,7 +306,7 @@ Public Class Clssh10
                                     Call A.ec.vzg(lststr1(1), CStr(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("te_NPnl")))
 
                                 ElseIf lststr1(0).Tag = "TIBNSH" Then
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tib_Number"), "").ToString.Trim) <> 0 Then
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tib_Number"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tib_Number"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
@@ -318,7 +317,7 @@ Public Class Clssh10
                                     Call A.ec.vzg(lststr1(1), CStr(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tib_NPnl")))
 
                                 ElseIf lststr1(0).Tag = "TOBNSH" Then
-                                    If CDbl(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tob_Number"), "").ToString.Trim) <> 0 Then
+                                    If Val(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tob_Number"), "").ToString.Trim) <> 0 Then
                                         Call A.ec.vzg(lststr1(1), CStr(UtilHelper.NumberToDate(A.ea.vxv(Report_SH_10_DSN.Tables(clsReport_SH_10).Rows(str).Item("tob_Number"), ""))))
                                     Else
                                         Call A.ec.vzg(lststr1(1), "")
