@@ -233,9 +233,9 @@ Public Class Clschar
 
                                         ' Money fields print blank for zero and format any other
                                         ' value with SetNumberFormat. For example, 0 gives an
-                                        ' empty cell and 1500 gives the formatted 1500. A value
-                                        ' CDbl cannot parse throws and skips the cell.
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_BasicPay)).ToString().Trim()) <> 0 Then
+                                        ' empty cell and 1500 gives the formatted 1500. An empty
+                                        ' value counts as zero.
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_BasicPay)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_BasicPay))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -243,7 +243,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_HousingAllowance & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_HousingAllowance)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_HousingAllowance)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_HousingAllowance))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -281,7 +281,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_Transportationallowance & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Transportationallowance)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Transportationallowance)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Transportationallowance))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -289,7 +289,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_OtherAllowances & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_OtherAllowances)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_OtherAllowances)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_OtherAllowances))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -305,7 +305,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_Amount & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Amount)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Amount)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Amount))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -313,7 +313,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_PaidFromAmount & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_PaidFromAmount)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_PaidFromAmount)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_PaidFromAmount))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
@@ -321,7 +321,7 @@ Public Class Clschar
 
                                     ElseIf ndcells(1).ToString() = (cst_fld_Outstanding & "1") Then
 
-                                        If CDbl(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Outstanding)).ToString().Trim()) <> 0 Then
+                                        If Val(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Outstanding)).ToString().Trim()) <> 0 Then
                                             NRtfTreeUtil.InsertText(ndcells(2), WebControlCS.UtilHelper.SetNumberFormat(ConvertUTL(dtCHG7.Tables(cst_tab_CHG7).Rows(start_row_index_cur).Item(cst_fld_Outstanding))))
                                         Else
                                             NRtfTreeUtil.InsertText(ndcells(2), "")
