@@ -35,6 +35,11 @@ Partial Public Class frm_CertList
     ''' its DatabaseError text is shown to the user.
     ''' </summary>
     Dim wex As BrasatiaException.BrasatiaException
+    ''' <summary>
+    ''' Message of the last error shown by AutoCertificateuninstall, so the same error is not shown
+    ''' again on every tick.
+    ''' </summary>
+    Dim lastautoerror As String = ""
 #End Region
 
 #Region "Properties"
@@ -396,6 +401,7 @@ Partial Public Class frm_CertList
                         Dim storecert As New X509Store(StoreName.My, StoreLocation.LocalMachine)
                         storecert.Open(OpenFlags.ReadWrite)
                         Dim cert As New X509Certificate2
+                        Try
                         ' Finds the certificate row whose DIRNAME equals the numeric value of the
                         ' row's subitem 1. The PFX bytes and file name are then taken from the
                         ' first match.
@@ -417,7 +423,9 @@ Partial Public Class frm_CertList
                         ' object is released, so the installed certificate can still sign.
                         cert.Import(str, EncriptDecript.Decrypt(lstitem.SubItems(5).Text), X509KeyStorageFlags.PersistKeySet)
                         storecert.Add(cert)
-                        storecert.Close()
+                        Finally
+                            storecert.Close()
+                        End Try
                         cert = Nothing
                         storecert = Nothing
                         Me.wex = BrasatiaException.BrasatiaException.getNewObject()
@@ -467,6 +475,7 @@ Partial Public Class frm_CertList
                 Dim storecert As New X509Store(StoreName.My, StoreLocation.LocalMachine)
                 storecert.Open(OpenFlags.ReadWrite)
                 Dim cert As New X509Certificate2
+                Try
                 Dim dr() As DataRow = Me.ds_ListOfAllRecord.Tables("certificate").Select("certificateno = " & lstitem.SubItems(1).Text)
                 Dim objbyte() As Byte = DataSetCodec.DecompressByte(Convert.FromBase64String(dr(0)("PFXFILE")))
                 Dim teS As String = EncriptDecript.Decrypt(dr(0)("PFXTEXTFILENAME"))
@@ -480,18 +489,22 @@ Partial Public Class frm_CertList
                 ' against the copy in the store.
                 cert.Import(str, EncriptDecript.Decrypt(lstitem.SubItems(5).Text), X509KeyStorageFlags.PersistKeySet)
                 storecert.Remove(cert)
-                storecert.Close()
+                Finally
+                    storecert.Close()
+                End Try
                 cert = Nothing
                 storecert = Nothing
-                Dim drxml() As DataRow = ds_installed.Tables(0).Select("DIRNAME = " & lstitem.SubItems(1).Text)
-                If drxml.Length > 0 Then
-                    Dim objrow As DataRow = drxml(0)
-                    ds_installed.Tables(0).Rows.Remove(objrow)
+                If ds_installed.Tables.Count > 0 Then
+                    Dim drxml() As DataRow = ds_installed.Tables(0).Select("DIRNAME = " & lstitem.SubItems(1).Text)
+                    If drxml.Length > 0 Then
+                        Dim objrow As DataRow = drxml(0)
+                        ds_installed.Tables(0).Rows.Remove(objrow)
+                    End If
                 End If
             Next
             ' The old file is deleted and the remaining rows are written fresh, so only the
             ' certificates still installed are kept.
-            If ds_installed.Tables(0).Rows.Count > 0 Then
+            If ds_installed.Tables.Count > 0 AndAlso ds_installed.Tables(0).Rows.Count > 0 Then
                 If System.IO.File.Exists(Application.StartupPath & "\TempFiles\CertInstall.xml") Then
                     xmlread.Close()
                     System.IO.File.Delete(Application.StartupPath & "\TempFiles\CertInstall.xml")
@@ -500,14 +513,20 @@ Partial Public Class frm_CertList
                     ds_installed.WriteXml(Application.StartupPath & "\TempFiles\CertInstall.xml")
                 End If
             Else
-                xmlread.Close()
-                System.IO.File.Delete(Application.StartupPath & "\TempFiles\CertInstall.xml")
+                If Not xmlread Is Nothing Then
+                    xmlread.Close()
+                    System.IO.File.Delete(Application.StartupPath & "\TempFiles\CertInstall.xml")
+                End If
             End If
             Me.LoadData()
             MessageBox.Show("Certificate Succesfully Uninstalled", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Dim rs As DialogResult = MessageBox.Show("Error -> " & ex.Message & ".", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If Not xmlread Is Nothing Then
+                xmlread.Close()
+            End If
         End Try
         ds_installed.Dispose()
         Me.Cursor = Cursors.Default
@@ -584,6 +603,7 @@ Partial Public Class frm_CertList
                 Dim storecert As New X509Store(StoreName.My, StoreLocation.LocalMachine)
                 storecert.Open(OpenFlags.ReadWrite)
                 Dim cert As New X509Certificate2
+                Try
                 Dim dr() As DataRow = Me.ds_ListOfAllRecord.Tables("certificate").Select("DIRNAME = " & Val(lstitem.SubItems(1).Text))
                 Dim objbyte() As Byte = DataSetCodec.DecompressByte(Convert.FromBase64String(dr(0)("PFXFILE")))
                 Dim teS As String = EncriptDecript.Decrypt(dr(0)("PFXTEXTFILENAME"))
@@ -595,7 +615,9 @@ Partial Public Class frm_CertList
                 System.IO.File.WriteAllBytes(str, objbyte)
                 cert.Import(str, EncriptDecript.Decrypt(lstitem.SubItems(5).Text), X509KeyStorageFlags.PersistKeySet)
                 storecert.Add(cert)
-                storecert.Close()
+                Finally
+                    storecert.Close()
+                End Try
                 cert = Nothing
                 storecert = Nothing
                 Me.wex = BrasatiaException.BrasatiaException.getNewObject()
@@ -691,8 +713,8 @@ Partial Public Class frm_CertList
     End Function
 
     ''' <summary>
-    ''' Adds only records not yet in the list. Unlike LoadData it sets no check mark or red colour
-    ''' and fills only the first ten columns. A bad row is skipped quietly, so the rest still load.
+    ''' Adds only records not yet in the list. Unlike LoadData it sets no check mark or red colour.
+    ''' A bad row is skipped quietly, so the rest still load.
     ''' </summary>
     Private Sub RefreshStatus()
         Dim lstitem As ListViewItem
@@ -715,6 +737,8 @@ Partial Public Class frm_CertList
                     lstitem.SubItems.Add(objdr.Item("Description"))
                     lstitem.SubItems.Add(objdr.Item("FIRMID"))
                     lstitem.SubItems.Add(objdr.Item("CERTID"))
+                    lstitem.SubItems.Add(tbl_df_vrfy_ClCs(objdr.Item("VALIDITYHOURS"), "String"))
+                    lstitem.SubItems.Add(tbl_df_vrfy_ClCs(objdr.Item("CERTENTITYID"), "String"))
                 End If
             Catch ex As Exception
             End Try
@@ -795,6 +819,7 @@ Partial Public Class frm_CertList
                     Dim storecert As New X509Store(StoreName.My, StoreLocation.LocalMachine)
                     storecert.Open(OpenFlags.ReadWrite)
                     Dim cert As New X509Certificate2
+                    Try
                     Dim dr() As DataRow = Me.ds_ListOfAllRecord.Tables("certificate").Select("certificateno = " & lstitem.SubItems(1).Text)
                     Dim objbyte() As Byte = DataSetCodec.DecompressByte(Convert.FromBase64String(dr(0)("PFXFILE")))
                     Dim teS As String = EncriptDecript.Decrypt(dr(0)("PFXTEXTFILENAME"))
@@ -806,7 +831,9 @@ Partial Public Class frm_CertList
                     System.IO.File.WriteAllBytes(str, objbyte)
                     cert.Import(str, EncriptDecript.Decrypt(lstitem.SubItems(5).Text), X509KeyStorageFlags.PersistKeySet)
                     storecert.Remove(cert)
-                    storecert.Close()
+                    Finally
+                        storecert.Close()
+                    End Try
                     cert = Nothing
                     storecert = Nothing
                     Me.wex = BrasatiaException.BrasatiaException.getNewObject()
@@ -821,12 +848,16 @@ Partial Public Class frm_CertList
                 Me.LoadData()
                 x = 0
             End If
+            Me.lastautoerror = ""
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            ' Because this runs on a timer, a repeating error shows a message box on each tick
-            ' once the timer is re-enabled.
-            Dim result3 As DialogResult = MessageBox.Show("Error -> " & ex.Message & ".", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' Because this runs on a timer, a repeating error is shown once, until a tick
+            ' completes without error.
+            If ex.Message <> Me.lastautoerror Then
+                Me.lastautoerror = ex.Message
+                Dim result3 As DialogResult = MessageBox.Show("Error -> " & ex.Message & ".", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
         ds_certificatetime.Dispose()
         Me.Cursor = Cursors.Default
@@ -904,6 +935,10 @@ Partial Public Class frm_CertList
         Dim lk_dr_cd As Integer = tmstitm.Tag
         Dim objtoken As New Token_BLL
         Me.wex = BrasatiaException.BrasatiaException.getNewObject()
+        If Me.list_pfx.SelectedItems.Count = 0 Then
+            MessageBox.Show("Please Select a Row to perform this action", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         Dim cer_id As Integer = Val(Me.list_pfx.SelectedItems(0).SubItems(9).Text)
         If objtoken.UpdateLinkDINDetails(cer_id, lk_dr_cd, dummyvariable.glbcompanyID, Me.GetDirectorFromID(lk_dr_cd), Me.GetDirectorADDRFromID(lk_dr_cd), Me.wex) > 0 Then
             Me.LoadData()
@@ -919,6 +954,10 @@ Partial Public Class frm_CertList
     Private Sub mstitem_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim tmstitm As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         Dim lk_dr_cd As Integer = tmstitm.Tag
+        If Me.list_pfx.SelectedItems.Count = 0 Then
+            MessageBox.Show("Please Select a Row to perform this action", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         Dim obj_DIRLst As New frm_DircList
         Dim cer_id As Integer = Val(Me.list_pfx.SelectedItems(0).SubItems(9).Text)
         obj_DIRLst.SendOption(lk_dr_cd, cer_id)
