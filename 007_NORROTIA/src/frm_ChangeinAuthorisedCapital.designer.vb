@@ -208,7 +208,7 @@ Partial Class frm_ChangeinAuthorisedCapital
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Cursor = System.Windows.Forms.Cursors.Default
         Me.GroupBox1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBox1.Location = New System.Drawing.Point(4, 338)
+        Me.GroupBox1.Location = New System.Drawing.Point(4, 234)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(574, 63)
         Me.GroupBox1.TabIndex = 2
