@@ -64,7 +64,7 @@ Public Class frm_ChangeinAuthorisedCapital
             Try
                 ' If no row is selected, Item(0) throws and the empty Catch ends the handler
                 ' without a message. Only a positive parsed value goes on to the delete.
-                Dim Id As Integer = CInt(Val(Me.lst_SheareHistoryList.SelectedItems.Item(0).SubItems(2).Text))
+                Dim Id As Integer = CInt(Val(Me.lst_SheareHistoryList.SelectedItems.Item(0).SubItems(0).Text))
 
                 If Id > 0 Then
 
@@ -128,7 +128,7 @@ Public Class frm_ChangeinAuthorisedCapital
         If Me._Year > 0 Then
             frm_ShareIncreaseDecrease = New frm_ShareIncreaseDecrease
             ' Item(0) is read here outside the Count check, so a selected row is a precondition.
-            frm_ShareIncreaseDecrease.Sendoption(PARAM_EDIT, _Year, CInt(Val(Me.lst_SheareHistoryList.SelectedItems.Item(0).SubItems(2).Text)))
+            frm_ShareIncreaseDecrease.Sendoption(PARAM_EDIT, _Year, CInt(Val(Me.lst_SheareHistoryList.SelectedItems.Item(0).SubItems(0).Text)))
             Dim reslt As DialogResult = frm_ShareIncreaseDecrease.ShowDialog()
 
             ' The refresh runs whatever the dialog returned, so a cancelled edit still reloads the
