@@ -218,7 +218,7 @@ Partial Class frm_CompMasterList
         Me.lst_CompMastList.HideSelection = False
         Me.lst_CompMastList.Location = New System.Drawing.Point(89, 118)
         Me.lst_CompMastList.Name = "lst_CompMastList"
-        Me.lst_CompMastList.Size = New System.Drawing.Size(530, 250)
+        Me.lst_CompMastList.Size = New System.Drawing.Size(530, 220)
         Me.lst_CompMastList.TabIndex = 401
         Me.lst_CompMastList.UseCompatibleStateImageBehavior = False
         Me.lst_CompMastList.View = System.Windows.Forms.View.Details
