@@ -127,9 +127,8 @@ Public Class frm_CompMasterList
 
    ''' <summary>
    ''' Case-insensitive substring match on the CompanyName column. Every row is first reset to its
-   ''' stripe colour, so highlights from earlier text are cleared. An empty box matches every row,
-   ''' since every string contains the empty string, so all rows turn bisque. This also removes the
-   ''' slate-grey mark on the current company. Any exception is swallowed.
+   ''' stripe colour, so highlights from earlier text are cleared. An empty box highlights no row
+   ''' and marks the current company in slate grey again. Any exception is swallowed.
    ''' </summary>
    Private Sub txt_search_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_search.TextChanged
       Try
@@ -141,10 +140,11 @@ Public Class frm_CompMasterList
                lvw.BackColor = Color.FromArgb(255, 255, 255, 255)
             End If
 
-            If lvw.SubItems(1).Text.ToLower.Contains(txt_search.Text.ToLower) Then
+            If txt_search.Text.Length > 0 AndAlso lvw.SubItems(1).Text.ToLower.Contains(txt_search.Text.ToLower) Then
                lvw.BackColor = Color.Bisque
             End If
          Next lvw
+         If txt_search.Text.Length = 0 Then selectrowcolor()
       Catch ex As Exception
 
       End Try
@@ -217,7 +217,7 @@ Public Class frm_CompMasterList
 
    ''' <summary>
    ''' The year is loaded from the combo's selected item before the company is chosen. With no year
-   ''' selected, a message is shown and the method still goes on to the row check. The Id comes
+   ''' selected, a message is shown and the method returns. The Id comes
    ''' through Val, so an empty or non-numeric cell gives 0 and is skipped. The grouped view's
    ''' Others header carries 0 and is skipped the same way. Any exception is swallowed.
    ''' </summary>
@@ -229,6 +229,7 @@ Public Class frm_CompMasterList
 
       Else
          MessageBox.Show("Şirkət seçilib. Zəhmət olmasa seçim edin.", DV.applicationtitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+         Exit Sub
       End If
 
          If lst_CompMastList.SelectedItems.Count > 0 Then
@@ -396,7 +397,7 @@ Public Class frm_CompMasterList
    End Sub
 
    ''' <summary>
-   ''' Each group gets a bold header row numbered from 1, with Id column 1, followed by its
+   ''' Each group gets a bold header row numbered from 1, with Id column 0, followed by its
    ''' companies. Company rows are indented by eight spaces and numbered again from 1 within each
    ''' group. Nothing is added when GroupMaster has no rows.
    ''' </summary>
@@ -414,7 +415,7 @@ Public Class frm_CompMasterList
                   lsti.Font = new Font(lst_CompMastList.Font,FontStyle.Bold)
                   lsti.SubItems.Add(inftocmbset.Tables("GroupMaster").Rows(yvar).Item("GroupName"))
                   lsti.SubItems.Add("")
-                  lsti.SubItems.Add(1)
+                  lsti.SubItems.Add(0)
                   If Not (inftocmbset Is Nothing) Then
                      If inftocmbset.Tables("CompanyMain") IsNot Nothing Then
                         If inftocmbset.Tables("CompanyMain").Rows.Count > 0 Then
