@@ -250,7 +250,7 @@ Partial Class frm_CreateUser
         Me.Btn_Close.cuteTransParent2 = 150
         Me.Btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.Btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Btn_Close.Location = New System.Drawing.Point(16, 399)
+        Me.Btn_Close.Location = New System.Drawing.Point(16, 349)
         Me.Btn_Close.Name = "Btn_Close"
         Me.Btn_Close.Size = New System.Drawing.Size(100, 23)
         Me.Btn_Close.TabIndex = 18
