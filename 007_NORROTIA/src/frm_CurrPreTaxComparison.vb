@@ -511,12 +511,12 @@ Public Class frm_CurrPreTaxComparison
         ' 7, and an empty string after trimming shows nothing.
         If e.RowIndex > 0 Then
             If e.ColumnIndex = 5 Then
-                If CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(6)).Trim.Length > 0 Then
+                If CType(trv_Presentation.Rows(e.RowIndex).Tag, ArrayList).Count > 6 AndAlso CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(6)).Trim.Length > 0 Then
                     PopupBalloon(CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(6)).Trim, Me, ToolTipIcon.Info, "iXBRL Linker", 20, 10)
                 End If
 
             ElseIf e.ColumnIndex = 6 Then
-                If CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(7)).Trim.Length > 0 Then
+                If CType(trv_Presentation.Rows(e.RowIndex).Tag, ArrayList).Count > 7 AndAlso CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(7)).Trim.Length > 0 Then
                     PopupBalloon(CommonFunctions.Convert2String(trv_Presentation.Rows(e.RowIndex).Tag(7)).Trim, Me, ToolTipIcon.Info, "iXBRL Linker", 20, 10)
                 End If
 
