@@ -121,9 +121,9 @@ Partial Public Class frm_DetailedProfitLoss
         ' when no stored row matched, and also for boxes filled from the prior year.
         List_ForgnexchanGAIN.Data_forgnXchnge.Id = CInt(NullToValue(t_c.Tag, "0"))
         List_ForgnexchanGAIN.Data_forgnXchnge.TagName = pTagName
-        ' Val reads only the leading numeric part of the text, so an empty box is saved as 0.
-        List_ForgnexchanGAIN.Data_forgnXchnge.Curr_period = Val(t_c.Text)
-        List_ForgnexchanGAIN.Data_forgnXchnge.Pre_period = Val(t_p.Text)
+        ' Thousands separators are dropped before the number is read, so an empty box is saved as 0.
+        List_ForgnexchanGAIN.Data_forgnXchnge.Curr_period = UtilHelper.Val(t_c.Text)
+        List_ForgnexchanGAIN.Data_forgnXchnge.Pre_period = UtilHelper.Val(t_p.Text)
         List_ForgnexchanGAIN.Data_forgnXchnge.Fyear = FYear
         List_ForgnexchanGAIN.Data_forgnXchnge.FrmType = FormType
         List_ForgnexchanGAIN.AddForgnexchange()
@@ -325,13 +325,13 @@ Partial Public Class frm_DetailedProfitLoss
     ''' </summary>
     Private Sub Calculation_Gain()
         CType(txt_forgnXchnGL_currnt_year_g,
-                  TextBox).Text = Val(CType(txt_forgnXchnGL_currnt_year_a,
+                  TextBox).Text = UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_a,
                   TextBox).Text) +
-                  Val(CType(txt_forgnXchnGL_currnt_year_b, TextBox).Text) +
-                  Val(CType(txt_forgnXchnGL_currnt_year_c, TextBox).Text) +
-                  Val(CType(txt_forgnXchnGL_currnt_year_d, TextBox).Text) +
-                  Val(CType(txt_forgnXchnGL_currnt_year_e, TextBox).Text) +
-                  Val(CType(txt_forgnXchnGL_currnt_year_f, TextBox).Text)
+                  UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_b, TextBox).Text) +
+                  UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_c, TextBox).Text) +
+                  UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_d, TextBox).Text) +
+                  UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_e, TextBox).Text) +
+                  UtilHelper.Val(CType(txt_forgnXchnGL_currnt_year_f, TextBox).Text)
     End Sub
 
 
@@ -341,13 +341,13 @@ Partial Public Class frm_DetailedProfitLoss
     ''' </summary>
     Private Sub Calculation_Gain_Prev()
         CType(txt_forgnXchnGL_prevse_year_g, _
-              TextBox).Text = Val(CType(txt_forgnXchnGL_prevse_year_a, _
+              TextBox).Text = UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_a, _
               TextBox).Text) + _
-              Val(CType(txt_forgnXchnGL_prevse_year_b, TextBox).Text) + _
-              Val(CType(txt_forgnXchnGL_prevse_year_c, TextBox).Text) + _
-              Val(CType(txt_forgnXchnGL_prevse_year_d, TextBox).Text) + _
-              Val(CType(txt_forgnXchnGL_prevse_year_e, TextBox).Text) + _
-              Val(CType(txt_forgnXchnGL_prevse_year_f, TextBox).Text)
+              UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_b, TextBox).Text) + _
+              UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_c, TextBox).Text) + _
+              UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_d, TextBox).Text) + _
+              UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_e, TextBox).Text) + _
+              UtilHelper.Val(CType(txt_forgnXchnGL_prevse_year_f, TextBox).Text)
     End Sub
 
 
@@ -377,8 +377,8 @@ Partial Public Class frm_DetailedProfitLoss
 
 
     ''' <summary>
-    ''' Sets group total q to the sum of lines h to p for the current year, using the same Val-based
-    ''' addition as Calculation_Gain. For example, h = 10, i = 20 and j to p empty gives q = "30".
+    ''' Sets group total q to the sum of lines h to p for the current year, using Val-based
+    ''' addition. For example, h = 10, i = 20 and j to p empty gives q = "30".
     ''' </summary>
     Private Sub Calculation_Gaina()
         CType(txt_forgnXchnGL_currnt_year_q,
