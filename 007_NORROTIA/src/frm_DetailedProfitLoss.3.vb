@@ -4,9 +4,9 @@ Partial Class frm_DetailedProfitLoss
     Private Delegate Sub RefreshCallback()
 
     Private Sub recount()
-        ' Val reads only the leading number of each box and gives 0 for empty or non-numeric text,
+        ' UtilHelper.Val drops thousands separators and reads the leading number of each box, giving 0 for empty or non-numeric text,
         ' so "12" plus "abc" adds 12 + 0; the Double sum is converted to text for TextBox29.
-        TextBox29.Text = Val(TextBox28.Text) + Val(TextBox27.Text) + Val(TextBox26.Text) + Val(TextBox25.Text) + Val(TextBox30.Text) + Val(TextBox24.Text) + Val(TextBox23.Text) + Val(TextBox22.Text) + Val(TextBox31.Text)
+        TextBox29.Text = UtilHelper.Val(TextBox28.Text) + UtilHelper.Val(TextBox27.Text) + UtilHelper.Val(TextBox26.Text) + UtilHelper.Val(TextBox25.Text) + UtilHelper.Val(TextBox30.Text) + UtilHelper.Val(TextBox24.Text) + UtilHelper.Val(TextBox23.Text) + UtilHelper.Val(TextBox22.Text) + UtilHelper.Val(TextBox31.Text)
     End Sub
 
     ''' <summary>
