@@ -90,9 +90,9 @@ Public Class frm_DetailswrtCompanies
         LoadComboBoxItems(Me.txt_others)
     End Sub
     ''' <summary>
-    ''' Builds two parallel lists of five entries each: Items gets a blank, "Yes", "Not Regular",
-    ''' "Not Provided" and "Sufficient", while each ItemData.Add puts one entry at the same
-    ''' position. For example, the fourth Items entry and the fourth ItemData entry both sit at
+    ''' Builds two parallel lists of nine entries each: Items gets a blank and the eight answer
+    ''' texts, while each ItemData.Add puts, at the same position, the index that Items.Add
+    ''' returned. For example, the fourth Items entry and the fourth ItemData entry both sit at
     ''' index 3. ChkandAddAudComment reads ItemData at SelectedIndex, so the two lists must keep the
     ''' same length and order. Index 0 is the blank entry that SaveDetails treats as "not answered".
     ''' </summary>
@@ -102,13 +102,18 @@ Public Class frm_DetailswrtCompanies
         cmb.Items.Add(" ")
         Dim DefaultItemIndex As Integer = cmb.ItemData.Add("")
         Dim defaultitem5 As Integer = cmb.Items.Add("Yes")
-        Dim defaultitem1 As Integer = cmb.ItemData.Add("Regular")
-        cmb.Items.Add("Not Regular")
-        Dim defaultitem2 As Integer = cmb.ItemData.Add("Not Applicable")
+        cmb.ItemData.Add(defaultitem5)
+        Dim defaultitem1 As Integer = cmb.Items.Add("Regular")
+        cmb.ItemData.Add(defaultitem1)
+        cmb.ItemData.Add(cmb.Items.Add("Not Regular"))
+        Dim defaultitem2 As Integer = cmb.Items.Add("Not Applicable")
+        cmb.ItemData.Add(defaultitem2)
         Dim defaultitem7 As Integer = cmb.Items.Add("Not Provided")
-        cmb.ItemData.Add("No")
-        cmb.Items.Add("Sufficient")
-        Dim defaultitem6 As Integer = cmb.ItemData.Add("Insufficient")
+        cmb.ItemData.Add(defaultitem7)
+        cmb.ItemData.Add(cmb.Items.Add("No"))
+        cmb.ItemData.Add(cmb.Items.Add("Sufficient"))
+        Dim defaultitem6 As Integer = cmb.Items.Add("Insufficient")
+        cmb.ItemData.Add(defaultitem6)
         ' Starting on the blank entry means a new form fails SaveDetails until every clause has
         ' been chosen.
         cmb.SelectedIndex = 0
@@ -374,6 +379,9 @@ Public Class frm_DetailswrtCompanies
                     ShowAudCommentDetail(Me.lbl_others.Tag.ToString, Me.txt_others)
                 Else
                     Me.mchk_Del = False
+                    For Each cmbItem As WebControl.WebCombo In New WebControl.WebCombo() {Me.txt_Fixed_Assets, Me.txt_inventories, Me.txt_loan_gvn_tkn_com, Me.txt_sec_301, Me.txt_accpt_public_dep, Me.txt_maint_cost_rcrd, Me.txt_statutory_dues, Me.txt_end_use_borrwd_fund, Me.txt_spl_sttue_chit_fund_comp, Me.txt_nidhi_benefit_fund_spl_aspect, Me.txt_FinComp_spl_aspect, Me.txt_term_loan, Me.txt_prefer_allotments, Me.txt_disclr_end_use_funds, Me.txt_others}
+                        cmbItem.Tag = 0
+                    Next
                 End If
             End If
         End If
