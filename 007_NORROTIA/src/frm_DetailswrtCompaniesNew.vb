@@ -163,6 +163,7 @@ Public Class frm_DetailswrtCompaniesNew
             insert_Audcomntdata(grp_CARO.Tag.ToString)
 
             If obj_GenInfo.InsertFromAudComent(GetConstr, objWebEx) = True Then
+                Call Fillupdata()
                 obj_frmwait.Close()
                 Application.DoEvents()
                 Dim dr As Windows.Forms.DialogResult
@@ -368,6 +369,9 @@ Public Class frm_DetailswrtCompaniesNew
                     Call LoadComment(lbl_others.Tag.ToString, txt_others)
                 Else
                     flag1 = False
+                    For Each cmb As WebCombo In New WebCombo() {txt_Fixed_Assets, txt_inventories, txt_loan_gvn_tkn_com, txt_accpt_public_dep, txt_maint_cost_rcrd, txt_statutory_dues, txt_term_loan, txt_prefer_allotments, txt_others}
+                        cmb.Tag = 0
+                    Next
                 End If
             End If
         End If
