@@ -221,7 +221,7 @@ Partial Public Class Frm_DirectorMas
         If Not Dirdataset Is Nothing Then
             If Not Dirdataset.Tables("CountryMaster") Is Nothing Then
                 If Dirdataset.Tables("CountryMaster").Rows.Count > 0 Then
-                    Dim dr() As DataRow = Dirdataset.Tables("CountryMaster").Select("Field10='" & cmb_Country.Text.Trim & "'")
+                    Dim dr() As DataRow = Dirdataset.Tables("CountryMaster").Select("Field10='" & cmb_Country.Text.Trim.Replace("'", "''") & "'")
                     If dr.Length > 0 Then
                         Me.txt_CntryCode.Text = Noid2blank(dr(0)("Field0"), "Rest")
                     End If
