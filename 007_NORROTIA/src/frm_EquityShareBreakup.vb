@@ -126,8 +126,8 @@ Public Class frm_EquityShareBreakup
     ''' </summary>
     Private Sub add_data(ByVal Element As String, ByVal txt As System.Windows.Forms.TextBox)
         eq_bll.Data_Equity.Id = CInt(txt.Tag)
-        ' A blank box is saved as 0.
-        eq_bll.Data_Equity.Amount = CDbl(CheckNull(txt.Text, "0"))
+        ' A blank box is saved as 0; text that is no number is read by Val, as the total check reads it.
+        eq_bll.Data_Equity.Amount = If(IsNumeric(txt.Text), CDbl(txt.Text), Val(CheckNull(txt.Text, "0")))
         eq_bll.Data_Equity.ElementName = Element
         eq_bll.Data_Equity.Fyear = yr_ended
         eq_bll.Data_Equity.FrmType = frmno
