@@ -86,7 +86,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' </summary>
     Private Sub subloadBoardMeetingData() Handles btnLoadMeeting.Click
         Dim dr As DataRow
-        If ds_Commitee.Tables("board_meeting_data") IsNot Nothing Then
+        If ds_Commitee IsNot Nothing AndAlso ds_Commitee.Tables("board_meeting_data") IsNot Nothing Then
             ButtonX1.Text = "Edit"
             For Each dr In ds_Commitee.Tables("board_meeting_data").Rows
                 TextBoxX1.Text = NullToString(dr("details"))
@@ -439,8 +439,7 @@ Partial Public Class frm_ExtractMinutBM
     End Sub
 
     ''' <summary>
-    ''' Any exception is caught and discarded with no message. If that happens before frmWait.Close
-    ''' runs, the wait form stays open.
+    ''' Any exception is caught; the wait form is closed and the error message is shown.
     ''' </summary>
     Private Sub subsaveCommitee()
         Try
@@ -465,7 +464,9 @@ Partial Public Class frm_ExtractMinutBM
                 Dim DR As DialogResult = MessageBox.Show(objException.DatabaseError, Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-
+            If frmWait IsNot Nothing AndAlso Not frmWait.IsDisposed Then frmWait.Close()
+            System.Windows.Forms.Application.DoEvents()
+            MessageBox.Show(ex.Message, Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -522,10 +523,10 @@ Partial Public Class frm_ExtractMinutBM
 
         For Each itm As ListViewItem In ListViewEx1.Items
             cntr += 1
-            ' The resolution ID is read from the third column with Val. Val takes the leading
+            ' The resolution ID is read from the first column with Val. Val takes the leading
             ' digits and gives 0 when there are none, for example "12a" gives 12 and "abc" gives
             ' 0.
-            objData_Word.DataMeetResollist_Word.ResolutionID = Val(itm.SubItems(2).Text)
+            objData_Word.DataMeetResollist_Word.ResolutionID = Val(itm.SubItems(0).Text)
             objData_Word.DataMeetResollist_Word.Id = 0
             ' FlagN1 stores the 1-based position in ListViewEx1, so three items are saved as 1, 2
             ' and 3 in their on-screen order.
@@ -565,7 +566,8 @@ Partial Public Class frm_ExtractMinutBM
                     DateTimePicker2.Focus()
                     Return blnValid
                 End If
-            ElseIf CheckBoxX3.Checked And txtadjurnpalce.Text.Trim = "" Then
+            End If
+            If CheckBoxX3.Checked And txtadjurnpalce.Text.Trim = "" Then
                 MessageBox.Show("Please Enter Adjourn Place", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 txtadjurnpalce.Focus()
                 Return blnValid
@@ -586,7 +588,7 @@ Partial Public Class frm_ExtractMinutBM
     ''' <summary>
     ''' Stages the deletion of the other-invite row with key mid, then calls AddBoardMeeting and
     ''' Insert. It returns True only after a successful insert. It returns False after a database
-    ''' error, and also after an exception, which is caught without a message.
+    ''' error, and also after an exception, whose message is shown.
     ''' </summary>
     Private Function subdeleteotherinviteempwordmas(ByVal mid As Long) As Boolean
         Try
@@ -608,6 +610,7 @@ Partial Public Class frm_ExtractMinutBM
                 Dim DR As DialogResult = MessageBox.Show(objException.DatabaseError, Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Function
