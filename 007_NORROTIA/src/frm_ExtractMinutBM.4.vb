@@ -61,7 +61,7 @@ Partial Public Class frm_ExtractMinutBM
 #Region "Add Selected Item to Destination ListView"
     ''' <summary>
     ''' Detaches the first selected attached item. It finds the output item whose column 1 text
-    ''' equals the selected item's column 2 text, turns that item black, then removes the selection.
+    ''' equals the selected item's column 0 text, turns that item black, then removes the selection.
     ''' With nothing selected, only the total label is refreshed. Double-click, Enter, the add-tag
     ''' menu item and the remove button all call it.
     ''' </summary>
@@ -69,7 +69,7 @@ Partial Public Class frm_ExtractMinutBM
 
         If lvDigramAtta.SelectedItems.Count > 0 Then
             For s As Integer = 0 To lvOutputDiagram.Items.Count - 1
-                If lvOutputDiagram.Items(s).SubItems(1).Text = lvDigramAtta.SelectedItems(0).SubItems(2).Text Then
+                If lvOutputDiagram.Items(s).SubItems(1).Text = lvDigramAtta.SelectedItems(0).Text Then
                     lvOutputDiagram.Items(s).ForeColor = Color.Black
                     Exit For
                 End If
@@ -167,7 +167,7 @@ Partial Public Class frm_ExtractMinutBM
     End Sub
     ''' <summary>
     ''' Dropping onto the output list detaches items. For each dragged item that came from the
-    ''' attached list, the output item with the same Text turns black. Any dragged item whose column
+    ''' attached list, the output item whose column 1 text equals its Text turns black. Any dragged item whose column
     ''' 1 text matches an attached entry is removed from the attached list.
     ''' </summary>
     Private Sub lvOutputDiagram_DragDrop(sender As Object, e As DragEventArgs) Handles lvOutputDiagram.DragDrop
@@ -180,7 +180,7 @@ Partial Public Class frm_ExtractMinutBM
             ' list onto itself changes no colour.
             If strSourceOfLV = LIST_VIEW_ATTACHED Then
                 For y = 0 To lvOutputDiagram.Items.Count - 1
-                    If x.Text = lvOutputDiagram.Items(y).Text Then
+                    If x.Text = lvOutputDiagram.Items(y).SubItems(1).Text Then
                         lvOutputDiagram.Items(y).ForeColor = Color.Black
 
                         Exit For
@@ -251,11 +251,11 @@ Partial Public Class frm_ExtractMinutBM
         Dim iteTmp As ListViewItem = selectedList(0)
 
         If Not iteTmp Is Nothing Then
-            ' Scans the attached list for an entry with the same column 1 text. If the drag came
+            ' Scans the attached list for an entry matching the dragged item. If the drag came
             ' from the attached list, the match is removed here so it can be reinserted at the new
             ' index. If it came from the output list, the drop stops before anything changes.
             For Each r As ListViewItem In lvDigramAtta.Items
-                If iteTmp.SubItems.Item(1).Text = r.SubItems.Item(1).Text Then
+                If iteTmp.SubItems.Item(1).Text = If(strSourceOfLV = LIST_VIEW_OUTPUT_DIAGRAM, r.Text, r.SubItems.Item(1).Text) Then
                     If strSourceOfLV = LIST_VIEW_ATTACHED Then
                         objListView.Items.Remove(iteTmp)
                         Exit For
