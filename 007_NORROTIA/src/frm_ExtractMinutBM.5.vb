@@ -205,7 +205,7 @@ Partial Public Class frm_ExtractMinutBM
             ' Each checked item adds one entry whose key and value come from two different
             ' sub-item columns.
             For Each Item In LvBDoc.CheckedItems
-                If Not htMNTemplateID.Contains(GetStringValueFromObject(Item.SubItems(CNodeType.ET_MN_SecraT345).Text, ConStr.StrZero)) Then
+                If Not htMNTemplateID.Contains(GetStringValueFromObject(Item.SubItems(CNodeType.ET_MN_ExtraNonSecra).Text, ConStr.StrZero)) Then
                     htMNTemplateID.Add(GetStringValueFromObject(Item.SubItems(CNodeType.ET_MN_ExtraNonSecra).Text, ConStr.StrZero), _
                     GetStringValueFromObject(Item.SubItems(CNodeType.ET_MN_SecraT345).Text, ConStr.StrZero))
                 End If
