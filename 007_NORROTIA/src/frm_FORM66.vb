@@ -615,22 +615,22 @@ Public Class frm_FORM66
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     Try
 
-                        ' The XML file must still exist during this call; it is deleted only after
-                        ' the PDF is written and opened.
+                        ' The XML file must still exist during this call; it is deleted once the
+                        ' dialog and any PDF work have ended.
                         WriteAcroFields(FilePath, SaveFileDialog1.FileName, XmlPath)
 
                         ' Process.Start opens the PDF with the program associated with its
                         ' extension.
                         Dim myProcess As Process = Process.Start(SaveFileDialog1.FileName)
-                        File.Delete(XmlPath)
                         Me.Close()
 
                     Catch ex As Exception
-                        ' Any failure in filling, opening or deleting ends here, with only the
+                        ' Any failure in filling or opening ends here, with only the
                         ' message shown.
                         Dim errorDlgRes As DialogResult = MessageBox.Show(ex.Message)
                     End Try
                 End If
+                File.Delete(XmlPath)
             Else ' show demo form
                 Dim frmdemoform As New frm_demoform
                 Dim ddr As DialogResult = frmdemoform.ShowDialog
@@ -659,14 +659,19 @@ Public Class frm_FORM66
         Dim pdfReader As PdfReader = New PdfReader(Pdftemplate)
         ' ChrW(0) keeps the template's PDF version, and False writes a complete new file rather
         ' than appending to it.
-        Dim pdfStamper As PdfStamper = New PdfStamper(pdfReader, New FileStream(newFile, FileMode.Create), ChrW(0), False)
-        Dim pdfFormFields As AcroFields = pdfStamper.AcroFields
-        Dim xfa As XfaForm = pdfFormFields.Xfa
-        xfa.FillXfaForm(xmldata)
-        pdfStamper.FormFlattening = True
-        ' The stamper closes before the reader; closing it writes the output file.
-        pdfStamper.Close()
-        pdfReader.Close()
+        Dim outStream As FileStream = New FileStream(newFile, FileMode.Create)
+        Try
+            Dim pdfStamper As PdfStamper = New PdfStamper(pdfReader, outStream, ChrW(0), False)
+            Dim pdfFormFields As AcroFields = pdfStamper.AcroFields
+            Dim xfa As XfaForm = pdfFormFields.Xfa
+            xfa.FillXfaForm(xmldata)
+            pdfStamper.FormFlattening = True
+            ' The stamper closes before the reader; closing it writes the output file.
+            pdfStamper.Close()
+        Finally
+            outStream.Close()
+            pdfReader.Close()
+        End Try
     End Sub
 
     Private Sub lbl_Signedby_Click(sender As Object, e As EventArgs) Handles lbl_Signedby.Click
