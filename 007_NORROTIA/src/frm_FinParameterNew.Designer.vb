@@ -230,7 +230,7 @@ Partial Class frm_FinParameterNew
         Me.btn_save.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_save.Location = New System.Drawing.Point(767, 554)
+        Me.btn_save.Location = New System.Drawing.Point(640, 525)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(93, 24)
         Me.btn_save.TabIndex = 41
@@ -243,7 +243,7 @@ Partial Class frm_FinParameterNew
         Me.btn_Close.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btn_Close.Location = New System.Drawing.Point(866, 554)
+        Me.btn_Close.Location = New System.Drawing.Point(739, 525)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(72, 24)
         Me.btn_Close.TabIndex = 42
