@@ -83,7 +83,7 @@ Partial Public Class frm_FinancialParameNew
             If temp = 0 Then
                 controlname.Checked = False
             ElseIf temp = 1 Then
-                rb_not_con_issue_biz.Checked = True
+                controlname.Checked = True
             End If
         End If
         controlname.Tag = tag
@@ -111,7 +111,7 @@ Partial Public Class frm_FinancialParameNew
             If temp = 0 Then
                 controlname.Checked = False
             ElseIf temp = 1 Then
-                rb_not_con_issue_biz.Checked = True
+                controlname.Checked = True
             End If
 
         End If
