@@ -946,7 +946,7 @@ Partial Class frm_FinancialParameters_23ACA
         '
         Me.lbl_expend_forgn_curr.AutoSize = True
         Me.lbl_expend_forgn_curr.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_expend_forgn_curr.Location = New System.Drawing.Point(541, 78)
+        Me.lbl_expend_forgn_curr.Location = New System.Drawing.Point(543, 97)
         Me.lbl_expend_forgn_curr.Name = "lbl_expend_forgn_curr"
         Me.lbl_expend_forgn_curr.Size = New System.Drawing.Size(15, 16)
         Me.lbl_expend_forgn_curr.TabIndex = 48
@@ -957,7 +957,7 @@ Partial Class frm_FinancialParameters_23ACA
         '
         Me.lbl_income_forgn_curr.AutoSize = True
         Me.lbl_income_forgn_curr.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_income_forgn_curr.Location = New System.Drawing.Point(543, 97)
+        Me.lbl_income_forgn_curr.Location = New System.Drawing.Point(543, 78)
         Me.lbl_income_forgn_curr.Name = "lbl_income_forgn_curr"
         Me.lbl_income_forgn_curr.Size = New System.Drawing.Size(15, 16)
         Me.lbl_income_forgn_curr.TabIndex = 58
@@ -968,7 +968,7 @@ Partial Class frm_FinancialParameters_23ACA
         '
         Me.lbl_earn_per_shr_diluted.AutoSize = True
         Me.lbl_earn_per_shr_diluted.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_earn_per_shr_diluted.Location = New System.Drawing.Point(543, 78)
+        Me.lbl_earn_per_shr_diluted.Location = New System.Drawing.Point(543, 57)
         Me.lbl_earn_per_shr_diluted.Name = "lbl_earn_per_shr_diluted"
         Me.lbl_earn_per_shr_diluted.Size = New System.Drawing.Size(15, 16)
         Me.lbl_earn_per_shr_diluted.TabIndex = 56
