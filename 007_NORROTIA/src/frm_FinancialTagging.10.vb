@@ -58,7 +58,10 @@ Partial Public Class frm_FinancialTagging
         ' prepared before validation.
         Update_recordFootNotes(Me.tv_BS.CurrentNode)
 
-        If (Not check_func()) Then Exit Sub
+        If (Not check_func()) Then
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         wtl_excp = BrasatiaException.BrasatiaException.getNewObject
         ' save_data runs only when the insert succeeds. On failure the cursor is restored, the
@@ -179,7 +182,7 @@ Level4:
         ' A new list replaces the old one, so un_mark_mark can no longer reach codes from an
         ' earlier pass.
         arr_list = New ArrayList()
-        If dataset_coa.Tables(str_TableName).Select(str_TableName_Filterex & Net.ColumnValueString(CType(Me.tv_BS.CurrentNode.Cells(StrColumn_LeadCode).Value, String)) & str_TableName_Filterdoced).Length > int_Zero Then
+        If dataset_coa.Tables(str_TableName).Select(str_TableName_Filterex & Net.ColumnValueString(CType(Me.tv_BS.CurrentNode.Cells(StrColumn_TagCode).Value, String)) & str_TableName_Filterdoced).Length > int_Zero Then
             For Each dr_row As DataRow In dataset_coa.Tables(str_TableName).Select(str_TableName_Filterex & Net.ColumnValueString(Me.tv_BS.CurrentNode.Cells(StrColumn_TagCode).Value) & str_TableName_Filterdoced)
                 string_value = CType(dr_row(str_tag_code), String).Trim
                 ' Blank codes are neither recorded nor marked.
