@@ -49,7 +49,7 @@ Partial Public Class frm_FinancialTagging
         ' The node's value is escaped and then closed with a single quote inside the Select
         ' filter, so quotes in user text cannot break the expression; with no matching row,
         ' nothing is cleared.
-        If TagSet.Tables(FINANCIAL_REPORT_REL_TABLE).Select(Relat_Refer & EscapeFilterValue(StringEnteredByUser(TreeNode.Cells(COLUMN_ID).Value)) & "'").Length > 0 Then
+        If TagSet.Tables(FINANCIAL_REPORT_REL_TABLE).Select(Relat_Refer & EscapeFilterValue(StringEnteredByUser(TreeNode.Cells(COLUMN_ATTREF).Value)) & "'").Length > 0 Then
             Dim collctdata As DataRow
             Dim r As Integer
             Dim colldata() As DataRow
@@ -79,8 +79,11 @@ Partial Public Class frm_FinancialTagging
             ' The sheet is unprotected only for the moment the row interiors are recolored, and
             ' protection is turned back on straight after.
             CType(axframeworknc.Sheets(rowIndex_Count), Object).Protection.Enabled = False
-            CType(axframeworknc.Sheets(rowIndex_Count), Object).Rows(startRowIndex, endRowIndex).Interior.Color = RGB(255, 255, 255)
-            CType(axframeworknc.Sheets(rowIndex_Count), Object).Protection.Enabled = True
+            Try
+                CType(axframeworknc.Sheets(rowIndex_Count), Object).Rows(startRowIndex, endRowIndex).Interior.Color = RGB(255, 255, 255)
+            Finally
+                CType(axframeworknc.Sheets(rowIndex_Count), Object).Protection.Enabled = True
+            End Try
         Catch ex As Exception
 
         End Try
@@ -88,7 +91,7 @@ Partial Public Class frm_FinancialTagging
     End Sub
 
     Private Sub treefinancialtag_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles treefinancialtag.Leave
-        If flushnode.Count > 1 Then
+        If flushnode.Count > 0 Then
             Dim rowindex As Integer
             ' Each stored entry is cast back to a tree node and its highlight is reset.
             For rowindex = 0 To flushnode.Count - 1 Step 1
