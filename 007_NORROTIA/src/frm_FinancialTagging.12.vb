@@ -170,6 +170,7 @@ Partial Public Class frm_FinancialTagging
             node.Cells(A.j.re(297640)).Value = ""
             aaro(node, activeCell)
         Catch exp As Exception
+            MessageBox.Show(exp.Message)
         End Try
     End Sub
     ''' <summary>
@@ -193,6 +194,7 @@ Partial Public Class frm_FinancialTagging
             End If
             jbv(node)
         Catch exp As Exception
+            MessageBox.Show(exp.Message)
         End Try
     End Sub
     ''' <summary>
@@ -217,6 +219,7 @@ Partial Public Class frm_FinancialTagging
 
             jbw(node)
         Catch exp As Exception
+            MessageBox.Show(exp.Message)
         End Try
     End Sub
 
