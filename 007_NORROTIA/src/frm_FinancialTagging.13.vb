@@ -35,7 +35,7 @@ Partial Public Class frm_FinancialTagging
         ' `a = b = True` groups as `(a = b) = True`. This branch therefore runs only when the
         ' edited column is fcAcc and its trimmed text equals geteditvalue. Because `And` does not
         ' short-circuit, the cell text is read even when the column differs.
-        If i.ColumnIndex = fcAcc And CStr(FG.Item(i.ColumnIndex, i.RowIndex).Value).ToString.Trim = geteditvalue = True Then
+        If i.ColumnIndex = fcAcc And CStr(FG.Item(i.ColumnIndex, i.RowIndex).Value & "").ToString.Trim = geteditvalue = True Then
             ' The 4000 floor applies only to rows whose valid-status text is not in
             ' validStatusList.
             If validStatusList.Contains(CStr(FG.Item(fcValidStatus, i.RowIndex).Value).Trim) = False Then
@@ -64,7 +64,7 @@ Partial Public Class frm_FinancialTagging
             getnodeattributecollection(FG.CurrentNode)
             ' If the unit/calc attributes fail to load, the handler returns at once and no sibling
             ' is recalculated.
-            If loaduomcalcattr() = False Then Exit Sub
+            If loaduomcalcattr() = False Then Me.Cursor = Cursors.Default : Exit Sub
             ' k and h come from the row's length and calc-length cells, with commas removed, and
             ' go to most of the search routines.
             k = Replace(FG.Item(fcLen, i.RowIndex).Value, ",", "")
@@ -96,13 +96,9 @@ Partial Public Class frm_FinancialTagging
                     Me.searchnodebytimecalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcDateTimeCal).Value).Trim = "*" _
-                Or CStr(FG.CurrentNode.Cells(fcDateTimeCal).Value).Trim = "" _
-                Or CStr(FG.CurrentNode.Cells(fcRptUnitCal).Value).Trim = "" _
                 Or CStr(FG.CurrentNode.Cells(fcRptUnitCal).Value).Trim = "*" Then
 
-                    ' A blank date-time or report-unit cell also selects this branch. As a result,
-                    ' a row with either cell empty never reaches the address, text-block,
-                    ' signature or key-audit branches.
+                    ' Only a "*" in the date-time or report-unit cell selects this branch.
                     Me.searchnodebydatetimecalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcBussAddressCal).Value).Trim = "*" _
@@ -113,14 +109,12 @@ Partial Public Class frm_FinancialTagging
                     Me.searchnodebyaddresscalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcTruncReason).Value).Trim = "*" _
-                Or CStr(FG.CurrentNode.Cells(fcTruncReason).Value).Trim = "" _
                 Or CStr(FG.CurrentNode.Cells(fcNoTruncReason).Value).Trim = "*" _
                 Or CStr(FG.CurrentNode.Cells(fcOpinionReason).Value).Trim = "*" _
                 Or CStr(FG.CurrentNode.Cells(fcqualifiedOpinionReason).Value).Trim = "*" _
                 Or CStr(FG.CurrentNode.Cells(fcMaterialReason).Value).Trim = "*" Then
 
-                    ' Text-block recalculation takes only the parent node and no lengths. A blank
-                    ' truncation-reason cell also leads here.
+                    ' Text-block recalculation takes only the parent node and no lengths.
                     Me.searchnodebytextblockcalctype(FG.CurrentNode.Parent)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcOpinionPara).Value).Trim = "*" _
@@ -174,7 +168,7 @@ Partial Public Class frm_FinancialTagging
             Me.Cursor = Cursors.Default
             ' Returns here so the cursor reset and refreshes happen once, for the fcAcc path only.
             Exit Sub
-        ElseIf i.ColumnIndex = fcAcc2 And CStr(FG.Item(i.ColumnIndex, i.RowIndex).Value).ToString.Trim = geteditvalue2 = True Then
+        ElseIf i.ColumnIndex = fcAcc2 And CStr(FG.Item(i.ColumnIndex, i.RowIndex).Value & "").ToString.Trim = geteditvalue2 = True Then
             If validStatusList.Contains(CStr(FG.Item(fcValidStatus, i.RowIndex).Value).Trim) = False Then
 
                 If Replace(FG.Item(i.ColumnIndex, i.RowIndex).Value, ",", "") < 4000 Then
@@ -197,7 +191,7 @@ Partial Public Class frm_FinancialTagging
             ' getnodeattributecollection2. The dispatch and refresh steps that follow are the
             ' same.
             getnodeattributecollection2(FG.CurrentNode)
-            If loaduomcalcattr() = False Then Exit Sub
+            If loaduomcalcattr() = False Then Me.Cursor = Cursors.Default : Exit Sub
 
             k = Replace(FG.Item(fcLen, i.RowIndex).Value, ",", "")
             h = Replace(FG.Item(fcCalcLen, i.RowIndex).Value, ",", "")
@@ -223,12 +217,10 @@ Partial Public Class frm_FinancialTagging
                     Me.searchnodebytimecalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcDateTimeCal).Value).Trim = "*" _
-                Or CStr(FG.CurrentNode.Cells(fcDateTimeCal).Value).Trim = "" _
-                Or CStr(FG.CurrentNode.Cells(fcRptUnitCal).Value).Trim = "" _
                 Or CStr(FG.CurrentNode.Cells(fcRptUnitCal).Value).Trim = "*" Then
 
-                    ' As in the first path, a blank date-time or report-unit cell selects this
-                    ' branch ahead of every later marker.
+                    ' As in the first path, only a "*" in the date-time or report-unit cell
+                    ' selects this branch.
                     Me.searchnodebydatetimecalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcBussAddressCal).Value).Trim = "*" _
@@ -239,7 +231,6 @@ Partial Public Class frm_FinancialTagging
                     Me.searchnodebyaddresscalctype(FG.CurrentNode.Parent, k, h)
 
                 ElseIf CStr(FG.CurrentNode.Cells(fcTruncReason).Value).Trim = "*" _
-                Or CStr(FG.CurrentNode.Cells(fcTruncReason).Value).Trim = "" _
                 Or CStr(FG.CurrentNode.Cells(fcNoTruncReason).Value).Trim = "*" _
                 Or CStr(FG.CurrentNode.Cells(fcOpinionReason).Value).Trim = "*" _
                 Or CStr(FG.CurrentNode.Cells(fcqualifiedOpinionReason).Value).Trim = "*" _
