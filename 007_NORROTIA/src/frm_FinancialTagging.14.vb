@@ -190,7 +190,7 @@ Partial Public Class frm_FinancialTagging
         If Me.FootNodeSaved Then
 
             LoadFootNotes()
-            UpdateNodeFlag(Me.Grid_Financial.CurrentNode, ReturnStringFromNullString(Me.Grid_Financial.CurrentNode.Cells(COL_MAPELEMENTNAME).Value), QCApplicable)
+            UpdateNodeFlag(Me.Grid_Financial.CurrentNode, ReturnStringFromNullString(Me.Grid_Financial.CurrentNode.Cells(COL_MAPELEMENTNAME2).Value), QCApplicable2)
 
         End If
 
@@ -204,7 +204,7 @@ Partial Public Class frm_FinancialTagging
     ''' </summary>
     Private Sub Grid_Financial_CellMouseEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid_Financial.CellMouseEnter
 
-        If e.RowIndex > ModuleValue.FALSE_VALUE Then
+        If e.RowIndex >= ModuleValue.FALSE_VALUE Then
 
             If e.ColumnIndex = FootNoteColumn Then
                 ' The row Tag is read late-bound by MapElementName, so it must be an object that
@@ -392,6 +392,7 @@ Partial Public Class frm_FinancialTagging
             End If
             Me.BeginInvoke(New OperationCompletedDelegate(AddressOf OperationCompleted))
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
