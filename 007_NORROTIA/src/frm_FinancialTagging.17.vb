@@ -69,7 +69,7 @@ Partial Public Class frm_FinancialTagging
                 ' total's code and appending a fixed suffix, so the children found depend on the
                 ' format of the total's code. The first child assigns rather than adds, which
                 ' matches adding to the starting DECIMAL_NONE only if that value is zero.
-                k0 = Me.FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "0-02")
+                k0 = Me.FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "-02")
                 If k0 IsNot Nothing Then
                     ' NullToValue turns an empty cell into "0", so a blank child line counts as
                     ' zero instead of failing the conversion in cellValue.
@@ -77,7 +77,7 @@ Partial Public Class frm_FinancialTagging
                     value2 = cellValue(CStr(NullToValue(k0.Cells(colIndex.currentYearValue).Value, "0")))
                 End If
                 Dim tmp As TreeGridNode
-                tmp = Me.FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "0-03")
+                tmp = Me.FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "-03")
                 ' Every child line is optional and a missing one adds nothing. For example, if the
                 ' first child holds 100 and 120, the second is absent and the third holds 50 and
                 ' 30, the total becomes 150 and 150, provided cellValue returns the plain number.
@@ -86,13 +86,13 @@ Partial Public Class frm_FinancialTagging
                     value2 += cellValue(CStr(NullToValue(tmp.Cells(colIndex.currentYearValue).Value, "0")))
                 End If
 
-                tmp = FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "0-04")
+                tmp = FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "-04")
                 If tmp IsNot Nothing Then
                     value1 += cellValue(CStr(NullToValue(tmp.Cells(colIndex.prevYearValue).Value, "0")))
                     value2 += cellValue(CStr(NullToValue(tmp.Cells(colIndex.currentYearValue).Value, "0")))
                 End If
 
-                tmp = FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "0-05")
+                tmp = FindNodeNew(surString.Substring(0, surString.Length - FVT.THREE) & "-05")
                 If tmp IsNot Nothing Then
                     value1 += cellValue(CStr(NullToValue(tmp.Cells(colIndex.prevYearValue).Value, "0")))
                     value2 += cellValue(CStr(NullToValue(tmp.Cells(colIndex.currentYearValue).Value, "0")))
