@@ -208,10 +208,10 @@ Partial Public Class frm_FinancialTagging
         If Not dt Is Nothing Then
             If Not dt.Tables("AutoFillDetail") Is Nothing Then
                 If dt.Tables("AutoFillDetail").Rows.Count > 0 Then
-                    Lvl = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(0)("PrevYr"), ""))
-                    AfRw = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(1)("PrevYrTx"), ""))
-                    ClassI = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(2)("ClassI"), ""))
-                    Days = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(3)("DaysSQ"), ""))
+                    Lvl = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(0)("PrevYr"), CStr(Lvl)))
+                    AfRw = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(1)("PrevYrTx"), CStr(AfRw)))
+                    ClassI = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(2)("ClassI"), CStr(ClassI)))
+                    Days = CInt(CheckNull(dt.Tables("AutoFillDetail").Rows(3)("DaysSQ"), CStr(Days)))
                 End If
             End If
         End If
@@ -396,6 +396,7 @@ Partial Public Class frm_FinancialTagging
         Application.DoEvents()
         ' Order matters: the tag data, row flags, footnotes, presentation and settings are all
         ' loaded before the grid is bound, the tag values are filled and the view is refreshed.
+        Try
         Call LoadFinancialTag()
         Call LoadsheetRowAccount()
         Call LoadFootnote()
@@ -404,10 +405,12 @@ Partial Public Class frm_FinancialTagging
         Call BindElementGrid()
         Call FillTagValues()
         Call RefreshTagView()
+        Finally
         ' The second DoEvents processes the close, so the wait form disappears before control
         ' returns.
         waitForm.Close()
         Application.DoEvents()
+        End Try
     End Sub
 
 End Class
