@@ -61,8 +61,8 @@ Partial Public Class frm_FinancialTagging
                     ''*** ปรับปรุงยอดตัวลบ
                     If dTblXBRL IsNot Nothing Then
                         If (dTblXBRL.Tables(C_TN.tn_Financial_Tagging) IsNot Nothing) Then
-                            ' Any exception in the lookups is swallowed, and the line is still
-                            ' saved with whatever amounts its cells then hold.
+                            ' Any exception in the lookups is shown and ends the walk, so the
+                            ' line is not saved with whatever amounts its cells then hold.
                             Try
                                 ''*** ค้นหาค่าเดิมและปรับเพิ่ม(-)
                                 Dim drCY() As DataRow = dTblXBRL.Tables(C_TN.tn_Financial_Tagging).Select("Tag = '" & WIA_Common.clsString.CStrSql(WIA_Common.clsString.GetString(r.Cells(C_GCOL.Col_H).Value)).Trim() & "' AND FYear =" & iForceFYear_PL)
@@ -90,7 +90,8 @@ Partial Public Class frm_FinancialTagging
                                 ' replaced above.
                                 r.Cells(C_GCOL.Col_K).Value = fSignAmount_CSV(dTotalAmtPY) ''*** New Value
                             Catch ex As Exception
-
+                                MessageBox.Show(ex.Message, MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                Return
                             End Try
                         End If
                     End If
@@ -212,7 +213,8 @@ Partial Public Class frm_FinancialTagging
                                 End If
 
                             Catch ex As Exception
-
+                                MessageBox.Show(ex.Message, MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                Return
                             End Try
                         End If
                     End If
