@@ -46,9 +46,8 @@ Partial Public Class frm_FinancialTagging
         Dim IsReverse As Boolean = False
 
 
-        ' These stay -1 until a stored row for the element and year is found. They are declared
-        ' outside the loop, so an ID found for one node carries into later nodes that have no
-        ' stored row of their own.
+        ' These stay -1 until a stored row for the element and year is found. They are reset
+        ' for each node, so an ID found for one node does not carry into later nodes.
         Dim RowID As Integer = -1
         Dim RowIDFrom As Integer = -1
         Dim iCurrentAmount As Double = 0
@@ -57,6 +56,8 @@ Partial Public Class frm_FinancialTagging
         ' Only the direct children of e are visited; deeper descendants are not reached by this
         ' loop.
         For Each obj As AdvancedDataGridView.TreeGridNode In e.Nodes
+            RowID = -1
+            RowIDFrom = -1
             ' Only rows whose column-index cell contains the SubTotal marker are subtotals handled
             ' here.
             If CEnvi.GetValueFromNormal(obj.Cells(FieldManagerColname_ColIndex).Value).Trim.Contains(FieldManagerColname_SubTotal) Then
@@ -179,8 +180,8 @@ Partial Public Class frm_FinancialTagging
 
 
 
-                        ' When a stored current-year row was found (or carried from an earlier
-                        ' node), one more entry reuses its ID with FlagN1 set.
+                        ' When a stored current-year row was found for this node, one more
+                        ' entry reuses its ID with FlagN1 set.
                         If RowID > Number_Zero Then
                             fintag_BLL.Data_finTag.ID = RowID
                             fintag_BLL.Data_finTag.FlagN1 = If(IsReverse = True, CommonConst.Flag_Two, CommonConst.Flag_One)
@@ -299,6 +300,11 @@ Partial Public Class frm_FinancialTagging
                                 roww.DefaultCellStyle.BackColor = Color.Red
                                 fetured_bgcolor = True
                             End If
+                        Else
+                            Dim roww As AdvancedDataGridView.TreeGridNode = GetNodeByElementName(ELNAme_TotalAssets)
+                            If roww IsNot Nothing Then
+                                roww.DefaultCellStyle.BackColor = Color.White
+                            End If
                         End If
 
                         ' Current-assets check: red on the TotCurrAsset row when the FlagN6 sum
@@ -314,11 +320,15 @@ Partial Public Class frm_FinancialTagging
                                 roww.DefaultCellStyle.BackColor = Color.Red
                                 fetured_bgcolor = True
                             End If
+                        Else
+                            Dim roww As AdvancedDataGridView.TreeGridNode = GetNodeByElementName(ELNAme_TotCurrAsset)
+                            If roww IsNot Nothing Then
+                                roww.DefaultCellStyle.BackColor = Color.White
+                            End If
                         End If
 
-                        ' Only the TotalAssets row is reset to white, and only when neither asset
-                        ' check set red. Example: a current-assets mismatch leaves TotalAssets
-                        ' with whatever colour it already had.
+                        ' The TotalAssets row is also set to white when neither asset check set
+                        ' red.
                         If fetured_bgcolor = False Then
                             Dim roww As AdvancedDataGridView.TreeGridNode = GetNodeByElementName(ELNAme_TotalAssets)
                             If roww IsNot Nothing Then
@@ -436,6 +446,7 @@ Partial Public Class frm_FinancialTagging
         frmpleaseSpecify.SendOption(str, RowID, EndYear, AccountName)
         ' The dialog is modal and its result is not examined.
         Dim dialogs As DialogResult = frmpleaseSpecify.ShowDialog()
+        frmpleaseSpecify.Dispose()
 
 
         ' Label data is reloaded however the dialog was closed.
