@@ -68,9 +68,9 @@ Partial Public Class frm_FinancialTagging
                     total_pref_PriorYear = total_pref_PriorYear - aari(Val(pref_note_TB.Cells(2).Value))
                 End If
 
-                ' A match on either year alone takes this branch, and both VIEW130 and VIEW133 are
+                ' A difference in either year alone takes this branch, and both VIEW130 and VIEW133 are
                 ' then overwritten.
-                If ((aari(trg.Cells("VIEW130").Value) = total_pref_currentYear) = True) Or ((aari(trg.Cells("VIEW133").Value) = total_pref_PriorYear) = True) Then
+                If ((aari(trg.Cells("VIEW130").Value) = total_pref_currentYear) = False) Or ((aari(trg.Cells("VIEW133").Value) = total_pref_PriorYear) = False) Then
                     IsSave = True
                     trg.Cells("VIEW130").Value = total_pref_currentYear
                     trg.Cells("VIEW133").Value = total_pref_PriorYear
@@ -144,7 +144,7 @@ Partial Public Class frm_FinancialTagging
                     total_ordinary_PriorYear = total_ordinary_PriorYear - aari(Val(ordinary_note_TB.Cells(4).Value))
                 End If
 
-                If ((aari(trg.Cells("VIEW150").Value) = total_ordinary_currentYear) = True) Or ((aari(trg.Cells("VIEW153").Value) = total_ordinary_PriorYear) = True) Then
+                If ((aari(trg.Cells("VIEW150").Value) = total_ordinary_currentYear) = False) Or ((aari(trg.Cells("VIEW153").Value) = total_ordinary_PriorYear) = False) Then
                     IsSave = True
                     trg.Cells("VIEW150").Value = total_ordinary_currentYear
                     trg.Cells("VIEW153").Value = total_ordinary_PriorYear
