@@ -783,7 +783,7 @@ Partial Public Class frm_FinancialTagging
                     RateUS = GetNumericValue(RateUS1.Cells(109).Value)
                 End If
                 If RateUS1 IsNot Nothing Then
-                    RateUS += GetNumericValue(RateUS1.Cells(109).Value)
+                    RateUS = GetNumericValue(RateUS1.Cells(109).Value)
                 End If
 
                 ' *** End: code added for Ticket#20170524433
