@@ -61,6 +61,7 @@ Partial Public Class frm_FinancialTagging
             frmCurrYear = New Frm_CurrYearColm
             Dim dlgResult As System.Windows.Forms.DialogResult = frmCurrYear.ShowDialog
             jbj = frmCurrYear.Num
+            frmCurrYear.Dispose()
             frmCurrYear = Nothing
             If Chr(jbj + jaf) = "" Then
                 Exit Sub
@@ -274,7 +275,7 @@ Partial Public Class frm_FinancialTagging
                         ' the SQL literal. For example, entries d1 and d2 give "Cast('d1' AS
                         ' Date),  Cast('d2' AS Date) ".
                         For idx As Integer = 0 To jba.Count - 1
-                            If idx = 0 Then
+                            If idx = 0 And jba.Count > 1 Then
                                 strDates = "Cast('" & CStr(jba(idx)).Replace("'", "''") & "' AS Date)" & ", "
                             ElseIf idx = jba.Count - 1 Then
                                 strDates = strDates & " " & "Cast('" & CStr(jba(idx)).Replace("'", "''") & "' AS Date)" & " "
@@ -492,7 +493,7 @@ Partial Public Class frm_FinancialTagging
                         Dim strDates As String = ""
                         ' The date list is built the same way as in the Bal_Act overwrite branch.
                         For idx As Integer = 0 To jba.Count - 1
-                            If idx = 0 Then
+                            If idx = 0 And jba.Count > 1 Then
                                 strDates = "Cast('" & CStr(jba(idx)).Replace("'", "''") & "' AS Date)" & ", "
                             ElseIf idx = jba.Count - 1 Then
                                 strDates = strDates & " " & "Cast('" & CStr(jba(idx)).Replace("'", "''") & "' AS Date)" & " "
