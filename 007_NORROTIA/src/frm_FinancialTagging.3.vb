@@ -277,7 +277,7 @@ Partial Public Class frm_FinancialTagging
             BindTreeData_FromDataBaseBasedonSchema(newnode)
             ' This runs after the recursion, so a node's descendants are listed before the
             ' node itself.
-            If row.Item("IsCaptial") <> 1 Then
+            If str.GetValue(row.Item("IsCaptial"), "0") <> 1 Then
                 fhnodelist.Add(row.Item("AM_Account_No"))
             End If
         Next
@@ -318,8 +318,10 @@ Partial Public Class frm_FinancialTagging
     Private Sub Lnk_Expand_one_level_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lnk_Expand_one_level.Click
         ' Requires a selected node. The node opens one level, and its capital children are
         ' then opened recursively.
-        GxgvInputSheetTreeGrid.CurrentNode.Expand()
-        LoadTopFSGrid(GxgvInputSheetTreeGrid.CurrentNode)
+        If GxgvInputSheetTreeGrid.CurrentNode IsNot Nothing Then
+            GxgvInputSheetTreeGrid.CurrentNode.Expand()
+            LoadTopFSGrid(GxgvInputSheetTreeGrid.CurrentNode)
+        End If
     End Sub
 
     ''' <summary>
@@ -329,7 +331,7 @@ Partial Public Class frm_FinancialTagging
     Private Sub LoadTopFSGrid(ByVal e As AdvancedDataGridView.TreeGridNode)
         Dim cn As AdvancedDataGridView.TreeGridNode
         For Each cn In e.Nodes
-            If CInt(cn.Tag(1)) = 1 Then
+            If CInt(str.GetValue(cn.Tag(1), "0")) = 1 Then
                 cn.Expand()
                 ' Lets the grid repaint between expansions, so a deep tree shows its progress
                 ' while it is being opened.
