@@ -61,7 +61,10 @@ Partial Public Class frm_FinancialTagging
 
                 ' When the check fails, the insert ends here without storing anything or reloading
                 ' the views.
-                If checkReportNodeName() = False Then Exit Sub
+                If checkReportNodeName() = False Then
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
+                End If
 
                 ' Cells 1 and 2 become the two widths passed to every width-taking routine below,
                 ' with an empty cell counting as 0.
@@ -178,6 +181,7 @@ endinsert:
                                                              MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                 If Result = System.Windows.Forms.DialogResult.Yes Then
+retrydelete:
                     Me.Cursor = Cursors.WaitCursor
                     Cls_FinTag_BLL = New W23ACBLL.FinancialTag_BLL
 
@@ -198,6 +202,7 @@ endinsert:
 
                         Dim Resulterr As DialogResult = MessageBox.Show(resError.DatabaseError, msgCaption, _
                                                                   MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
+                        If Resulterr = System.Windows.Forms.DialogResult.Retry Then GoTo retrydelete
                     End If
                     Me.Cursor = Cursors.Default
                     ' After a confirmed delete, whatever its outcome, the context menu reopens at
@@ -330,7 +335,8 @@ endcase:
             End If
 
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, msgCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
