@@ -316,7 +316,7 @@ Partial Public Class frm_FinancialTagging
         End Try
 
         ' check whether a node was found
-        If CleanString(tvn.Cells(c.Col_Element_Name).Value) = strPath Then
+        If Not tvn Is Nothing AndAlso CleanString(tvn.Cells(c.Col_Element_Name).Value) = strPath Then
             Return tvn
         End If
 
@@ -472,7 +472,7 @@ Partial Public Class frm_FinancialTagging
                         ' The amount recorded for the tag is read from the tFinTag_FlagN2N1
                         ' column.
                         CurAmt = CDbl(NullToValue(dsrow(tConstant.tFinTag_FlagN2N1), "0"))
-                        nodeCur = TreeView_FindNodeByElement(CleanString(drastr(0)(tConstant.tElementName)))
+                        nodeCur = TreeView_FindNodeByElement(CleanString(drastr(i)(tConstant.tElementName)))
                         If Not nodeCur Is Nothing Then
                             pNode = nodeCur
                             CurBalance = CDbl(NullToValue(nodeCur.Cells(c.Col_ClosingBalance).Value, "0"))
@@ -508,7 +508,7 @@ Partial Public Class frm_FinancialTagging
                         Dim nodePrev As AdvancedDataGridView.TreeGridNode
                         dsrow = drPrev(i)
                         prvAmt = CDbl(NullToValue(dsrow(tConstant.tFinTag_FlagN2N1), "0"))
-                        nodePrev = TreeView_FindNodeByElement(CleanString(drPrev(0)(tConstant.tElementName)))
+                        nodePrev = TreeView_FindNodeByElement(CleanString(drPrev(i)(tConstant.tElementName)))
                         If Not nodePrev Is Nothing Then
                             PrevBalance = CDbl(NullToValue(nodePrev.Cells(c.Col_ClosingBalance).Value, "0"))
                             If prvAmt = NullToValue(nodePrev.Cells(c.Col_Amount).Value, "0") Then
