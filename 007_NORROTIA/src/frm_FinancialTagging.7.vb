@@ -361,6 +361,8 @@ Partial Public Class frm_FinancialTagging
                         Catch ex As Exception
 
                         End Try
+                    Else
+                        path.Close()
                     End If
                     ' intId is set whenever a row exists, even when the stored document is null
                     ' and the user is then asked for a file.
