@@ -22,6 +22,10 @@ Partial Class frm_FinancialTagging
             Dim clsid As System.Guid = _
                 New System.Guid("00024500-0000-0000-C000-000000000046")
 
+            Dim excelBefore As New System.Collections.Generic.List(Of Int32)
+            For Each prcBefore As Process In System.Diagnostics.Process.GetProcessesByName("EXCEL")
+                excelBefore.Add(prcBefore.Id)
+            Next
             ' Starts a separate Excel application instance from the fixed class id, so the
             ' workbook opens in an instance this method can close and release.
             oExcel = System.Activator.CreateInstance(System.Type.GetTypeFromCLSID(clsid))
@@ -87,10 +91,10 @@ Partial Class frm_FinancialTagging
                     ' Cleans up whatever the first attempt created. Errors are ignored because the
                     ' workbook may never have opened.
                     Try
-                        oBook.Close()
+                        If oBook IsNot Nothing Then oBook.Close()
                         oExcel.Quit()
 
-                        System.Runtime.InteropServices.Marshal.ReleaseComObject(oBook)
+                        If oBook IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(oBook)
 
                         System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
                         oBook = Nothing
@@ -108,6 +112,13 @@ Partial Class frm_FinancialTagging
 
                     Catch exp2 As Exception
                         System.Windows.Forms.MessageBox.Show("Service is busy please retry")
+                        oExcel.Quit()
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+                        oExcel = Nothing
+                        DSOFramer1.ActiveSheet.Protection.Enabled = True
+                        DSOFramer1.ActiveSheet.Protection.AllowFormattingColumns = True
+                        DSOFramer1.ActiveSheet.Protection.AllowFormattingRows = True
+                        Return
                     End Try
 
                     oSheets = oBook.Worksheets
@@ -121,7 +132,7 @@ Partial Class frm_FinancialTagging
                             oExcel.Visible = False
                             oExcel.Parent.Windows(1).Visible = False
                         Catch ex1 As Exception
-                            System.Windows.Forms.MessageBox.Show(ex.Message)
+                            System.Windows.Forms.MessageBox.Show(ex1.Message)
                         End Try
 
                         Dim currentSheet As Excel.Worksheet = owsheet
@@ -155,7 +166,7 @@ Partial Class frm_FinancialTagging
 
                             Next
                         Catch ex3 As Exception
-
+                            System.Windows.Forms.MessageBox.Show("Service is busy please retry Error: " & ex3.Message)
                         End Try
 
                         ' Each sheet is locked again even if its paste or widths failed.
@@ -166,8 +177,8 @@ Partial Class frm_FinancialTagging
 
                     Next
 
-                    ' Close(True) saves any changes to the source workbook before Excel quits.
-                    oBook.Close(True)
+                    ' Close(False) discards any changes to the source workbook before Excel quits.
+                    oBook.Close(False)
                     oExcel.Quit()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(oSheets)
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(oBook)
@@ -175,11 +186,11 @@ Partial Class frm_FinancialTagging
                     oBook = Nothing
                     oExcel = Nothing
                 Catch ex1 As Exception
-                    ' As a last resort, every running process named EXCEL is killed, not just the
-                    ' one started here.
+                    ' As a last resort, the processes named EXCEL that were not running before
+                    ' this method started are killed.
                     Dim pProcess() As Process = System.Diagnostics.Process.GetProcessesByName("EXCEL")
                     For Each pr As Process In pProcess
-                        pr.Kill()
+                        If Not excelBefore.Contains(pr.Id) Then pr.Kill()
                     Next
                     oBook = Nothing
                     oExcel = Nothing
