@@ -44,6 +44,10 @@ Partial Public Class frm_FinancialTagging
             tempfilepath = Application.StartupPath & "\temp"
 
             Dim filepath As String
+            Dim excelBefore As New System.Collections.Generic.List(Of Int32)
+            For Each prcBefore As Process In System.Diagnostics.Process.GetProcessesByName("EXCEL")
+                excelBefore.Add(prcBefore.Id)
+            Next
 
             Try
                 ' If creation fails, xlApp stays Nothing, so the first call on it throws into the
@@ -76,7 +80,7 @@ Partial Public Class frm_FinancialTagging
                 End Try
 
                 ' The grid receives whatever text this saved file contains.
-                xlWB.SaveAs(filepath, FileFormat:=Excel.XlFileFormat.xlWorkbookNormal)
+                xlWB.SaveAs(filepath, FileFormat:=Excel.XlFileFormat.xlXMLSpreadsheet)
                 xlWB.Close()
                 xlApp.Quit()
 
@@ -197,10 +201,10 @@ Partial Public Class frm_FinancialTagging
                     xlApp = Nothing
 
                 Catch ex As Exception
-                    ' As a last resort this kills every process named EXCEL, including ones this
-                    ' form did not start.
+                    ' As a last resort this kills the processes named EXCEL that were not running
+                    ' before this method started.
                     For Each prc As Process In System.Diagnostics.Process.GetProcessesByName("EXCEL")
-                        prc.Kill()
+                        If Not excelBefore.Contains(prc.Id) Then prc.Kill()
                     Next
                     xlWB = Nothing
                     xlApp = Nothing
@@ -237,7 +241,7 @@ Partial Public Class frm_FinancialTagging
     End Sub
 
     Private Sub tgvw_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tgvw.KeyDown
-        If e.Control And CInt(e.KeyCode) = Keys.Z Or CInt(e.KeyCode) = Keys.Y Then
+        If e.Control And CInt(e.KeyCode) = Keys.Z Then
             Redo_Undo()
         ElseIf e.Control And e.Shift And CInt(e.KeyCode) = Keys.T Then
 
