@@ -89,12 +89,12 @@ Partial Public Class frm_FinancialTaggingAOC4
                 End Try
             Catch ex As Exception
                 Try
-                    ' Whatever the first attempt opened is closed here. If it was never opened,
+                    ' Whatever the first attempt opened is closed here. If Excel was never started,
                     ' the error is swallowed.
                     Try
-                        Workbook.Close()
+                        If Workbook IsNot Nothing Then Workbook.Close()
                         excel_Application.Quit()
-                        Marshal.ReleaseComObject(Workbook)
+                        If Workbook IsNot Nothing Then Marshal.ReleaseComObject(Workbook)
                         Marshal.ReleaseComObject(excel_Application)
                         Workbook = Nothing
                         excel_Application = Nothing
@@ -118,7 +118,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                             excel_Application.Visible = False
                             excel_Application.ActiveWorkbook.Windows(1).Visible = False
                         Catch ex3 As Exception
-                            MessageBox.Show(ex.Message)
+                            MessageBox.Show(ex3.Message)
                         End Try
                         Dim usedRange As Excel.Range = ws.UsedRange
                         ' The used range goes through the clipboard, so the paste below reads
@@ -159,8 +159,13 @@ Partial Public Class frm_FinancialTaggingAOC4
                     excel_Application = Nothing
                 Catch ex5 As Exception
                     Dim arrProcess As Process() = Process.GetProcessesByName("Excel")
+                    Dim excelPid As Integer = 0
+                    Try
+                        GetWindowThreadProcessId(New IntPtr(CInt(excel_Application.Hwnd)), excelPid)
+                    Catch ex6 As Exception
+                    End Try
                     For Each p As Process In arrProcess
-                        p.Kill()
+                        If excelPid <> 0 AndAlso p.Id = excelPid Then p.Kill()
                     Next
                     Workbook = Nothing
                     excel_Application = Nothing
@@ -190,9 +195,8 @@ Partial Public Class frm_FinancialTaggingAOC4
         Next
     End Sub
     Private Sub advancedDataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles AdvancedDataGridView1.KeyDown
-        ' Because And binds tighter than Or, this reads as (Ctrl+V) Or S, so a plain S with no
-        ' modifier also runs cm_save_Click_2. Both branches below are then skipped.
-        If e.Control And e.KeyCode = Keys.V Or e.KeyCode = Keys.S Then 'add save
+        ' Ctrl+V and Ctrl+S both run cm_save_Click_2. Both branches below are then skipped.
+        If e.Control And (e.KeyCode = Keys.V Or e.KeyCode = Keys.S) Then 'add save
             cm_save_Click_2()
         Else
             If e.Control And e.Shift And e.KeyCode = Keys.K Then
