@@ -61,7 +61,10 @@ Partial Public Class frm_FinancialTaggingAOC4
             ' skips the footnote save and all recolouring.
             Me.tag_xbrl(CType(Me.trv_financial.CurrentNode, DataGridViewRow))
 
-            If Not Validation() Then Exit Sub
+            If Not Validation() Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             ' A fresh error object per save means DatabaseError reflects only this insert.
             gErrorObj = BrasatiaException.BrasatiaException.getNewObject
