@@ -135,7 +135,7 @@ L_1:
     ''' <summary>
     ''' Resets tagging for the current account's non-summary rows (gcb_summ = '0') in the
     ''' auto-assign table, then blanks the node's liability cells. Any exception is caught and
-    ''' ignored.
+    ''' reported to the user.
     ''' </summary>
     Private Sub FeedData_gnb_liab(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_FeedLiab.Click
         Dim _DrGl As DataRow
@@ -171,7 +171,7 @@ L_1:
                 Me._Grd1_TrGrd1.CurrentNode.Cells("gnb_liabfrm").Value = ""
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
