@@ -19,10 +19,9 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' </summary>
     Private Sub moq(sender As Object, e As DataGridViewCellEventArgs) Handles __n4d7b3ef7300acf70c892d832.CellEndEdit
 
-        ' Because VB's And does not short-circuit, the edited cell's text is read and trimmed
-        ' for every column, not just column 6. The branch runs only when the trimmed text
-        ' differs from mnm.
-        If e.ColumnIndex = 6 And Not CStr(__n4d7b3ef7300acf70c892d832.Item(e.ColumnIndex, e.RowIndex).Value).ToString.Trim = mnm Then
+        ' AndAlso short-circuits, so the edited cell's text is read and trimmed only for
+        ' column 6. The branch runs only when the trimmed text differs from mnm.
+        If e.ColumnIndex = 6 AndAlso Not Convert.ToString(__n4d7b3ef7300acf70c892d832.Item(e.ColumnIndex, e.RowIndex).Value).ToString.Trim = mnm Then
             Dim instantvalcdnEdit, prevvalcdnEdit As Double
             ' Negatives are allowed only for rows whose column-10 code appears in mnt. Every
             ' other row must hold zero or more.
@@ -51,7 +50,10 @@ Partial Public Class frm_FinancialTaggingAOC4
             ' are read. Moving it later would change what those reads see.
             mov(Me.__n4d7b3ef7300acf70c892d832.CurrentNode)
             ' Returning here skips both the total routines and the refresh below.
-            If aasl() = False Then Exit Sub
+            If aasl() = False Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             ' Columns 11 and 12 are read into Doubles by implicit conversion. They are read
             ' after mov and aasl, so they reflect the row as it stands at that point.
             prevvalcdnEdit = __n4d7b3ef7300acf70c892d832.Item(11, e.RowIndex).Value
@@ -115,10 +117,10 @@ jmpcancel:
                 ' for every other value.
                 If mmv = 1 Then mpl() Else mpk()
             End If
-            ' The cursor is reset only on this path. The early exits above return before this
+            ' The cursor is reset here on the full path. The early exits above return before this
             ' line.
             Me.Cursor = Cursors.Default
-        ElseIf e.ColumnIndex = 7 And Not CStr(__n4d7b3ef7300acf70c892d832.Item(e.ColumnIndex, e.RowIndex).Value).ToString.Trim = mnl Then
+        ElseIf e.ColumnIndex = 7 AndAlso Not Convert.ToString(__n4d7b3ef7300acf70c892d832.Item(e.ColumnIndex, e.RowIndex).Value).ToString.Trim = mnl Then
             Dim instantvalcdnEdit, prevvalcdnEdit As Double
             ' The same mnt exemption decides whether a negative value is allowed in column 7.
             If Not mnt.Contains(CStr(__n4d7b3ef7300acf70c892d832.Item(10, e.RowIndex).Value).Trim) Then
@@ -141,7 +143,10 @@ jmpcancel:
             ' mow plays the part that mov plays for column 6. It runs before the aasl check
             ' and before the row's amounts are read.
             mow(Me.__n4d7b3ef7300acf70c892d832.CurrentNode)
-            If aasl() = False Then Exit Sub
+            If aasl() = False Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             prevvalcdnEdit = __n4d7b3ef7300acf70c892d832.Item(11, e.RowIndex).Value
             instantvalcdnEdit = __n4d7b3ef7300acf70c892d832.Item(12, e.RowIndex).Value
             ' The dispatch is the same as for column 6: the same cells, the same codes and the
