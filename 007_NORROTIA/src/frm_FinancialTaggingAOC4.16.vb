@@ -258,9 +258,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                 Dim col3amt As Double = 0
                 Dim col4amt As Double = 0
                 ' Starts from dgvrow's recomputed amounts and subtracts the row found for the
-                ' ReverseID reference. That lookup happens after the ReverseID block has
-                ' written its values.
-                TempRow = FindnoteRow(GetListCellValue("ReverseID"))
+                ' ReverseID1 reference, read before this block writes its own cells.
+                TempRow = FindnoteRow(GetListCellValue("ReverseID1"))
 
                 If Not dgvrow Is Nothing Then
                     col3amt = CVal2(dgvrow.Cells("Col3Amount").Value)
