@@ -98,51 +98,51 @@ Partial Public Class frm_FinancialTaggingAOC4
                 row20oinCY = FindNodeByCode(aasx("Q1Q20aoc4"))
                 row20oinPY = FindNodeByCode(aasx("Q1Q20aoc4pw"))
 
-                ' Only the current-year node is tested for Nothing. The previous-year total is
+                ' Each node is tested for Nothing before its cell is read. The previous-year total is
                 ' built from the Amount_CY cell of the paired pw node, not from an Amount_PY cell.
                 ' Val turns text with no leading number into 0.
                 If row5mCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row5mCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row5mPY.Cells("Amount_CY").Value)
+                    If row5mPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row5mPY.Cells("Amount_CY").Value)
                 End If
 
                 If row6mCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row6mCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row6mPY.Cells("Amount_CY").Value)
+                    If row6mPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row6mPY.Cells("Amount_CY").Value)
                 End If
 
                 If row7mCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row7mCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row7mPY.Cells("Amount_CY").Value)
+                    If row7mPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row7mPY.Cells("Amount_CY").Value)
                 End If
 
                 If row8mnCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row8mnCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row8mnPY.Cells("Amount_CY").Value)
+                    If row8mnPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row8mnPY.Cells("Amount_CY").Value)
                 End If
 
                 If row12PCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row12PCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row12PPY.Cells("Amount_CY").Value)
+                    If row12PPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row12PPY.Cells("Amount_CY").Value)
                 End If
 
                 If row13sbCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row13sbCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row13sbPY.Cells("Amount_CY").Value)
+                    If row13sbPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row13sbPY.Cells("Amount_CY").Value)
                 End If
 
                 If row17cpCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row17cpCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row17cpPY.Cells("Amount_CY").Value)
+                    If row17cpPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row17cpPY.Cells("Amount_CY").Value)
                 End If
 
                 If row18othCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row18othCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row18othPY.Cells("Amount_CY").Value)
+                    If row18othPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row18othPY.Cells("Amount_CY").Value)
                 End If
                 If row20oinCY IsNot Nothing Then
                     Subtotal_CY = Subtotal_CY + Val(row20oinCY.Cells("Amount_CY").Value)
-                    Subtotal_PY = Subtotal_PY + Val(row20oinPY.Cells("Amount_CY").Value)
+                    If row20oinPY IsNot Nothing Then Subtotal_PY = Subtotal_PY + Val(row20oinPY.Cells("Amount_CY").Value)
                 End If
 
                 ' Writing the subtotals back to the header row lets the second section reuse them.
@@ -211,10 +211,9 @@ Partial Public Class frm_FinancialTaggingAOC4
                 ' If that row is missing, pf and pt stay 0 and the subtraction below makes them
                 ' the negated subtotals, for example -320 and -250.
                 If row22rpiCY IsNot Nothing Then
-                    ' These two assignments take the cell values without Val, unlike every other
-                    ' read in this method.
-                    pf = row22rpiCY.Cells("Amount_CY").Value
-                    pt = row22rpiCY.Cells("Amount_PY").Value
+                    ' These two assignments treat an empty or null cell as 0.
+                    pf = Val(NullToString(row22rpiCY.Cells("Amount_CY").Value))
+                    pt = Val(NullToString(row22rpiCY.Cells("Amount_PY").Value))
                 End If
 
                 ' This is true only when the first section found its header node; otherwise pf and
