@@ -311,6 +311,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                         ' fields of this object, and only when the board-meeting node exists.
                         oB_BLL.Data_soav.StmtofProfitnLoss_CYR = GetStringfromDouble(boardmeetingcurrentyear)
                         oB_BLL.Data_soav.StmtofProfitnLoss_PYR = GetStringfromDouble(boardmeetingpreviousyear)
+                        oB_BLL.UpdatestmtofAccountsValidation()
 
                         
                     End If
@@ -641,8 +642,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                     If (Not boardmeetingcashTreeNode Is Nothing) Then
 
 
-                        oB_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(boardmeetingcurrentyear)
                         oB_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(boardmeetingpreviousyear)
+                        oB_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(boardmeetingcurrentyear)
                         oB_BLL.UpdatestmtofAccountsValidation()
 
                     End If
@@ -652,8 +653,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ' The audit pair holds just the other end-of-period balances.
                     If (Not auditCashTreeNode Is Nothing) Then
 
-                        oCM_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(auditcurrentyear)
                         oCM_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(auditpreviousyear)
+                        oCM_BLL.Data_soav.CashAndCashEquivalntsAtEndOfYear = GetStringfromDouble(auditcurrentyear)
                         oCM_BLL.UpdatestmtofAccountsValidation()
 
                     End If
@@ -802,8 +803,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ' Its figures come entirely from TotalLiabilitiesMember.
                     If (Not boardmeetingbalanceTreeNode Is Nothing) Then
 
-                        oB_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(boardmeetingcurrentyear)
                         oB_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(boardmeetingpreviousyear)
+                        oB_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(boardmeetingcurrentyear)
                         oB_BLL.UpdatestmtofAccountsValidation()
                     End If
 
@@ -813,8 +814,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                     If Not auditbalanceTreeNode Is Nothing Then
 
 
-                        oCM_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(auditcurrentyear)
                         oCM_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(auditpreviousyear)
+                        oCM_BLL.Data_soav.TotalEquityAndLiabilities = GetStringfromDouble(auditcurrentyear)
                         oCM_BLL.UpdatestmtofAccountsValidation()
                     End If
 
