@@ -270,14 +270,14 @@ Partial Public Class frm_FinancialTaggingAOC4
         FinancialDimension.Add(FinancialTag_ElementID_DIM, "")
         FinancialDimension.Add(FinancialTag_ElementName_DIM, "")
 
-        ' DimentionList is created empty here. The four code-to-name pairs below go into
-        ' FinancialDimension, which ends up with six entries. Two dimension codes may share a
-        ' name, because only keys must be distinct.
-        DimentionList = New Hashtable
-        FinancialDimension.Add(AOC_Dimension2107, AOC_DimensionAB200827_NAME)
-        FinancialDimension.Add(AOC_Dimension2109, AOC_DimensionABL200827_NAME)
-        FinancialDimension.Add(AOC_Dimension2007, AOC_DimensionAB200827_NAME)
-        FinancialDimension.Add(AOC_Dimension2009, AOC_DimensionABL200827_NAME)
+        ' DimentionList is created only if it does not exist yet. The four code-to-name pairs
+        ' below go into DimentionList, keeping any entries it already holds. Two dimension codes
+        ' may share a name, because only keys must be distinct.
+        If DimentionList Is Nothing Then DimentionList = New Hashtable
+        DimentionList(AOC_Dimension2107) = AOC_DimensionAB200827_NAME
+        DimentionList(AOC_Dimension2109) = AOC_DimensionABL200827_NAME
+        DimentionList(AOC_Dimension2007) = AOC_DimensionAB200827_NAME
+        DimentionList(AOC_Dimension2009) = AOC_DimensionABL200827_NAME
     End Sub
 
     ''' <summary>
@@ -328,17 +328,20 @@ Partial Public Class frm_FinancialTaggingAOC4
         frmWaitForm = New frm_wait
         frmWaitForm.Show()
         Application.DoEvents()
-        LoadTagDetails()
-        ManageContextMenu()
-        LoadFinancialDetails()
-        FillTreeGrid()
-        LoadSettings()
-        LoadExcelData()
-        ApplyTagColors()
-        SetButtonStatus()
-        frmWaitForm.Close()
-        frmWaitForm.Dispose()
-        Application.DoEvents()
+        Try
+            LoadTagDetails()
+            ManageContextMenu()
+            LoadFinancialDetails()
+            FillTreeGrid()
+            LoadSettings()
+            LoadExcelData()
+            ApplyTagColors()
+            SetButtonStatus()
+        Finally
+            frmWaitForm.Close()
+            frmWaitForm.Dispose()
+            Application.DoEvents()
+        End Try
     End Sub
 
     ''' <summary>
