@@ -152,6 +152,8 @@ Partial Public Class frm_FinancialTaggingAOC4
             Dim VAmount4 As Double = 0.0
 
             For Each Row In e.Nodes
+                HIID = 0
+                HIID2 = 0
                 ' Contains is case-sensitive, so only exact "Assets" or "EquityAndLiabilities"
                 ' substrings match.
                 If CStr(Row.Cells(2).Value).Trim.Contains("Assets") = True Or CStr(Row.Cells(2).Value).Trim.Contains("EquityAndLiabilities") = True Then
@@ -215,11 +217,10 @@ Partial Public Class frm_FinancialTaggingAOC4
                         ObjFinTag.Data_finTag.RoleName = ""
                         ObjFinTag.Data_finTag.ElementName = CStr(Row.Cells(2).Value)
                     Catch ex As Exception
-
+                        Continue For
                     End Try
 
-                    ' Errors while queuing are swallowed. The id-based records below are still
-                    ' queued, and Insert still runs.
+                    ' An error while queuing skips this row, so nothing is inserted for it.
                     Try
                         ObjFinTag.AddfinTag()
                         ObjFinTag.Data_finTag.ID = 0
@@ -232,6 +233,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                         ObjFinTag.Data_finTag.FlagN2 = IsCopiedXBRLGroupWiseType
                         ObjFinTag.AddfinTag()
                     Catch ex As Exception
+                        Continue For
                     End Try
 
 
@@ -262,6 +264,8 @@ Partial Public Class frm_FinancialTaggingAOC4
         Else
 
             For Each Row In e.Nodes
+                HIID = 0
+                HIID2 = 0
                 If CStr(Row.Cells(2).Value).Trim.Contains("Assets") = True Or CStr(Row.Cells(2).Value).Trim.Contains("EquityAndLiabilities") = True Then
                     If (CStr(Row.Cells(2).Value).Trim() <> "b.EquityAndLiabilities(BS)") = CBool(1) And (CStr(Row.Cells(2).Value).Trim() <> "EquityAndLiabilities(BS)") = CBool(1) Then
                         If Not ResultSum Is Nothing Then
@@ -333,11 +337,11 @@ Partial Public Class frm_FinancialTaggingAOC4
                         Exit Sub
                     End If
                 ElseIf CStr(Row.Cells(2).Value).Trim = "DEEquity(SE)" = CBool(1) And CStr(Row.Cells(3).Value).Trim = "(DEEquity)" = CBool(1) Then
-                    ' The cell text is read with Val directly, without CurrConvert. The raised
+                    ' The cell text is read with Val after CurrConvert. The raised
                     ' Amount3 and Amount4 are used for later rows in this loop and are passed to
                     ' the parent call below.
-                    Amount3 = Amount3 + Val(CStr(Row.Cells(4).Value))
-                    Amount4 = Amount4 + Val(CStr(Row.Cells(5).Value))
+                    Amount3 = Amount3 + Val(CurrConvert(CStr(Row.Cells(4).Value)))
+                    Amount4 = Amount4 + Val(CurrConvert(CStr(Row.Cells(5).Value)))
                 End If
             Next
         End If
