@@ -64,26 +64,26 @@ Partial Public Class frm_FinancialTaggingAOC4
                                         '' Get finantial Summation amount for last Tagged
                                         If iRows_finantialTag.Length > 0 Then
                                             ' Sums every earlier FY1 amount for the element, then
-                                            ' writes the sum minus Py plus Cy into the PY cell.
+                                            ' writes the sum minus Py plus Cy into the CY cell.
                                             ' For example, an earlier sum of 1000 with Py 200 and
                                             ' Cy 350 gives 1150. This FY1-based result lands in
-                                            ' the PY cell, which is later saved with FYear FY2.
+                                            ' the CY cell, which is later saved with FYear FY1.
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY1)
                                             '' ADD Last Amount to be summed 
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(amt - Py + Cy)
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(amt - Py + Cy)
                                             ' Keeps only the ID of the first matching row, even
                                             ' when several earlier rows were summed.
                                             iFinanitialTagId = iRows_finantialTag(0)(TBL_finantialTag_fld("ID"))
                                         Else
 
-                                            ' No earlier FY1 tag: the PY cell takes TotCy, the sum
+                                            ' No earlier FY1 tag: the CY cell takes TotCy, the sum
                                             ' of the CY cells of the non-total rows above this
                                             ' one.
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy) ' Note: ConvCurrency is function to convert value in currency 
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy) ' Note: ConvCurrency is function to convert value in currency 
                                         End If
 
-                                        ' The same lookup for FY2. Its result goes into the CY
-                                        ' cell, which is later saved with FYear FY1.
+                                        ' The same lookup for FY2. Its result goes into the PY
+                                        ' cell, which is later saved with FYear FY2.
                                         Dim iRows_finantialTag_2() As DataRow = iStatementFY1Tag.Tables(grwFinancialTagClassName).Select(TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
                                         If iRows_finantialTag_2.Length > 0 Then
                                             ' Same arithmetic with Py1 and Cy1. For example, an
@@ -91,13 +91,13 @@ Partial Public Class frm_FinancialTaggingAOC4
                                             ' 440.
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
                                             '' ADD Last Amount to be summed 
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(amt - Py1 + Cy1)
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(amt - Py1 + Cy1)
                                             iFinanitialTagId2 = iRows_finantialTag_2(0)(TBL_finantialTag_fld("ID"))
                                         Else
 
-                                            ' No earlier FY2 tag: the CY cell takes TotCy1, the
+                                            ' No earlier FY2 tag: the PY cell takes TotCy1, the
                                             ' sum of the PY cells of the non-total rows above.
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy1) ' Note: ConvCurrency is function to convert value in currency 
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy1) ' Note: ConvCurrency is function to convert value in currency 
                                         End If
 
 
@@ -115,7 +115,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                             ' Insert Tagging 
                             Dim ifinantialTagging As New W23ACBLL.FinancialTag_BLL
                             ' The FY1 record is built from the CY cell as it stands now, holding
-                            ' the value just written by the FY2 lookup or its fallback. Parent
+                            ' the value just written by the FY1 lookup or its fallback. Parent
                             ' element, account and role names are left blank.
                             ifinantialTagging.Data_finTag.ID = 0
                             ifinantialTagging.Data_finTag.Amount = CDbl(Me.ConvCurrency(.Cells(Me.DgvAOCCY).Value))
@@ -199,25 +199,25 @@ Partial Public Class frm_FinancialTaggingAOC4
                                         If iRows_finantialTag.Length > 0 Then
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY1)
                                             '' ADD Last Amount to be summed 
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(amt - Py + Cy)
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(amt - Py + Cy)
                                             iFinanitialTagId = iRows_finantialTag(0)(TBL_finantialTag_fld("ID"))
                                         Else
-                                            ' No earlier FY1 tag: the PY cell takes the plain
+                                            ' No earlier FY1 tag: the CY cell takes the plain
                                             ' change Cy - Py. For example, Cy 350 and Py 200 give
                                             ' 150.
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(Cy - Py)
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(Cy - Py)
                                         End If
 
                                         Dim iRows_finantialTag_2() As DataRow = iStatementFY1Tag.Tables(grwFinancialTagClassName).Select(TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
                                         If iRows_finantialTag_2.Length > 0 Then
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
                                             '' ADD Last Amount to be summed 
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(amt - Py1 + Cy1)
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(amt - Py1 + Cy1)
                                             iFinanitialTagId2 = iRows_finantialTag_2(0)(TBL_finantialTag_fld("ID"))
                                         Else
-                                            ' Likewise, the CY cell takes Cy1 - Py1 when FY2 has
+                                            ' Likewise, the PY cell takes Cy1 - Py1 when FY2 has
                                             ' no earlier tag.
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(Cy1 - Py1)
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(Cy1 - Py1)
                                         End If
 
 
@@ -325,10 +325,10 @@ Partial Public Class frm_FinancialTaggingAOC4
                                         '' Get finantial Summation amount for last Tagged
                                         If iRows_finantialTag.Length > 0 Then
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY1)
-                                            ' Unlike tagALLSubItem_Data, the PY cell takes TotCy
+                                            ' Unlike tagALLSubItem_Data, the CY cell takes TotCy
                                             ' even when an earlier FY1 tag exists. The earlier sum
                                             ' is used only in the check below.
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy)
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy)
                                             iFinanitialTagId = iRows_finantialTag(0)(TBL_finantialTag_fld("ID"))
                                             ' If the running sum differs from what the earlier tag
                                             ' implies, Cy is moved by Py minus the earlier sum.
@@ -342,22 +342,22 @@ Partial Public Class frm_FinancialTaggingAOC4
                                         Else
                                             ' Both branches write TotCy. Without an earlier tag,
                                             ' Cy is left unchanged.
-                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy) ' Note: ConvCurrency is function to convert value in currency 
+                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy) ' Note: ConvCurrency is function to convert value in currency 
                                         End If
 
                                         Dim iRows_finantialTag_2() As DataRow = iStatementFY1Tag.Tables(grwFinancialTagClassName).Select(TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
                                         If iRows_finantialTag_2.Length > 0 Then
                                             Dim amt As Double = iStatementFY1Tag.Tables(grwFinancialTagClassName).Compute("SUM(" & TBL_finantialTag_fld("Amount") & ")", TBL_finantialTag_fld("ElementName") & "='" & SearchSQLExp(CleanNumeric(.Cells(Me.DgvAOCElementNameCol).Value)).Trim() & grwFinancialTagYear & "=" & FY2)
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy1)
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy1)
                                             iFinanitialTagId2 = iRows_finantialTag_2(0)(TBL_finantialTag_fld("ID"))
                                             ' Same check for FY2, using TotCy1, Py1 and Cy1.
                                             If TotCy1 <> Me.ConvCurrency(amt - Py1 + Cy1) Then
                                                 Cy1 = Cy1 + Py1 - amt
                                             End If
                                         Else
-                                            ' Both branches write TotCy1 into the CY cell. Cy1
+                                            ' Both branches write TotCy1 into the PY cell. Cy1
                                             ' changes only when an earlier FY2 tag disagrees.
-                                            .Cells(Me.DgvAOCCY).Value = Me.ConvCurrency(TotCy1) ' Note: ConvCurrency is function to convert value in currency 
+                                            .Cells(Me.DgvAOCPY).Value = Me.ConvCurrency(TotCy1) ' Note: ConvCurrency is function to convert value in currency 
                                         End If
 
 
