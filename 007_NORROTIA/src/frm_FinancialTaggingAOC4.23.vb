@@ -70,6 +70,10 @@ Partial Public Class frm_FinancialTaggingAOC4
                             If (Not myds.Tables(FinancialTag_BLL.Tables_finTag) Is Nothing) Then
                                 Try
                                     Dim fdr() As DataRow
+                                    firstnewID = 0
+                                    secondnewID = 0
+                                    fyearcurrent = RoundAmount(HideNul(nchild.Cells(egcol_L).Value))
+                                    fyearcurrent2 = RoundAmount(HideNul(nchild.Cells(egcol2_L).Value))
 
                                     ' Existing iyear rows for this element. The element text
                                     ' passes through FixQuote before it is placed inside the
@@ -333,6 +337,9 @@ Partial Public Class frm_FinancialTaggingAOC4
         Dim resourses As String
         ' The key is the current node's element text, passed through FixQuote and Trim,
         ' followed by "_1". Example: element "X" gives "X_1".
+        If (tg_L.CurrentNode Is Nothing) Then
+            Exit Sub
+        End If
         resourses = FixQuote(HideNul(tg_L.CurrentNode.Cells(egElment).Value)).Trim() + "_1"
 
         Dim roleid As Integer = (-1)
