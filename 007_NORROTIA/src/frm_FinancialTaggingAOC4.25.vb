@@ -74,9 +74,9 @@ Partial Public Class frm_FinancialTaggingAOC4
                 End If
 
                 ' Or evaluates both comparisons, and the row is rewritten when at least one stored
-                ' amount already equals its computed sum. Example: stored 175 and 90 against sums
-                ' 175 and 100 match on the first side, so the cells become 175 and 100.
-                If aasu(otm(tn.Cells(contWActual).Value)) = vv Or aasu(otm(tn.Cells(contWPreced).Value)) = ww Then
+                ' amount differs from its computed sum. Example: stored 175 and 90 against sums
+                ' 175 and 100 differ on the second side, so the cells become 175 and 100.
+                If aasu(otm(tn.Cells(contWActual).Value)) <> vv Or aasu(otm(tn.Cells(contWPreced).Value)) <> ww Then
                     ' A single qualifying block is enough to make the final Insert run, even if
                     ' the other blocks are skipped.
                     flgSave = True
@@ -167,9 +167,9 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ww += aasu(otm(tn2.Cells(contWPreced).Value))
                 End If
 
-                ' Same qualifying rule as the first block: one matching side is enough for both
+                ' Same qualifying rule as the first block: one differing side is enough for both
                 ' cells to be overwritten and both records added.
-                If aasu(otm(tn.Cells(contWActual).Value)) = vv Or aasu(otm(tn.Cells(contWPreced).Value)) = ww Then
+                If aasu(otm(tn.Cells(contWActual).Value)) <> vv Or aasu(otm(tn.Cells(contWPreced).Value)) <> ww Then
                     flgSave = True
 
                     tn.Cells(contWActual).Value = vv
@@ -261,7 +261,7 @@ Partial Public Class frm_FinancialTaggingAOC4
 
                 ' The condition compares values after aasu on the stored cells with the sums built
                 ' the same way, so both sides are compared as Double.
-                If aasu(otm(tn.Cells(contWActual).Value)) = vv Or aasu(otm(tn.Cells(contWPreced).Value)) = ww Then
+                If aasu(otm(tn.Cells(contWActual).Value)) <> vv Or aasu(otm(tn.Cells(contWPreced).Value)) <> ww Then
                     flgSave = True
 
                     tn.Cells(contWActual).Value = vv
@@ -334,9 +334,9 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ww += aasu(otm(tn2.Cells(contWPreced).Value))
                 End If
 
-                ' If neither stored amount equals its sum, the cells keep their old values and no
+                ' If both stored amounts equal their sums, the cells keep their values and no
                 ' records are added for 140904.
-                If aasu(otm(tn.Cells(contWActual).Value)) = vv Or aasu(otm(tn.Cells(contWPreced).Value)) = ww Then
+                If aasu(otm(tn.Cells(contWActual).Value)) <> vv Or aasu(otm(tn.Cells(contWPreced).Value)) <> ww Then
                     flgSave = True
 
                     tn.Cells(contWActual).Value = vv
