@@ -268,7 +268,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                         strcol = ""
                         For intloop = 0 To marrColmnList.Count - 1
                             If intloop = 0 Then
-                                strcol = "(" & marrColmnList(intloop) & ","
+                                strcol = "(" & marrColmnList(intloop) & If(marrColmnList.Count = 1, ")", ",")
                             ElseIf intloop = marrColmnList.Count - 1 Then
                                 strcol = strcol & Const_Semicolon & marrColmnList(intloop) & ")"
                             Else
@@ -461,7 +461,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                         strcol1 = ""
                         For intloop1 = 0 To marrColmnList.Count - 1
                             If intloop1 = 0 Then
-                                strcol1 = "(" & marrColmnList(intloop1) & ","
+                                strcol1 = "(" & marrColmnList(intloop1) & If(marrColmnList.Count = 1, ")", ",")
                             ElseIf intloop1 = marrColmnList.Count - 1 Then
                                 strcol1 = strcol1 & Const_Semicolon & marrColmnList(intloop1) & ")"
                             Else
@@ -474,7 +474,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                             objFinancialTagging = New FinancialTag_BLL
                             ' Deletes tags for the listed columns and refreshes the grid and the
                             ' summary, but computes or inserts no new totals.
-                            objFinancialTagging.DeleteFinanceTagdata(mintGIFINCOMEID, Const_Table_PrevYear, strcol1)
+                            objFinancialTagging.DeleteFinanceTagdata(mintGIFINCOMEID, Const_Table_Two_Y, strcol1)
                             objFinancialTagging = Nothing
                             UpdateTagValueInGrid()
                             Updatesummarytagdata()
