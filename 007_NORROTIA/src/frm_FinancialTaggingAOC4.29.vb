@@ -299,7 +299,7 @@ Partial Public Class frm_FinancialTaggingAOC4
             Else
                 Me.__n4d7b3ef7300acf70c892d832.CurrentNode.Cells(6).ReadOnly = True
                 Me.__n4d7b3ef7300acf70c892d832.CurrentNode.Cells(8).ReadOnly = True
-                Me.__n4d7b3ef7300acf70c892d832.CurrentCell = Me.__n4d7b3ef7300acf70c892d832.CurrentNode.Cells(8)
+                Me.__n4d7b3ef7300acf70c892d832.CurrentCell = Me.__n4d7b3ef7300acf70c892d832.CurrentNode.Cells(9)
                 SendKeys.Send("{ENTER}")
             End If
         End If
@@ -389,7 +389,7 @@ Start:
             Dim l1 As String = ""
             For ix As Integer = 0 To moc.Count - 1
                 If ix = 0 Then
-                    l1 = "'" & moc(ix) & "',"
+                    l1 = "'" & moc(ix) & "'" & If(moc.Count > 1, ",", "")
                 ElseIf ix = moc.Count - 1 Then
                     l1 = l1 & "'" & moc(ix) & "'"
                 Else
@@ -409,6 +409,7 @@ Start:
                 sm_aoc4()
                 sn_AOC4()
                 mpa()
+                Me.Cursor = Cursors.Default
                 Dim l2 As DialogResult
                 l2 = MessageBox.Show("บันทึกข้อมูลเสร็จแล้ว", A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -482,7 +483,7 @@ Start:
 
         For ix As Integer = 0 To moc.Count - 1
             If ix = 0 Then
-                sl = "'" & moc(ix) & "',"
+                sl = "'" & moc(ix) & "'" & If(moc.Count > 1, ",", "")
             ElseIf ix = moc.Count - 1 Then
                 sl = sl & "'" & moc(ix) & "'"
             Else
