@@ -146,6 +146,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                         RowItem.Cells(gc_ColumnPreviousAmount).Value = ""
                     End If
                 Catch ex As Exception
+                    System.Windows.Forms.MessageBox.Show(ex.Message)
 
                 End Try
 
@@ -255,6 +256,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                             End If
                     End Select
                 Catch ex As Exception
+                    System.Windows.Forms.MessageBox.Show(ex.Message)
 
                 End Try
 
