@@ -35,6 +35,8 @@ Partial Public Class frm_FinancialTaggingAOC4
     ''' </summary>
     Private mnq As frm_wait
 
+    Private Declare Function GetWindowThreadProcessId Lib "user32.dll" (ByVal hWnd As IntPtr, ByRef lpdwProcessId As Integer) As Integer
+
 
     ''' <summary>
     ''' Opens the chosen workbook in Excel, re-saves it as temp.xls in the startup folder and hands
@@ -58,6 +60,9 @@ Partial Public Class frm_FinancialTaggingAOC4
                 ' Cancelling returns before the wait form is created, so the closing code at the
                 ' end is skipped.
                 mmx = True
+                xlAppz.Quit()
+                Marshal.ReleaseComObject(xlAppz)
+                xlAppz = Nothing
                 Exit Sub
             End If
             mnq = New frm_wait()
@@ -79,9 +84,9 @@ Partial Public Class frm_FinancialTaggingAOC4
             Catch ex As Exception
 
             End Try
-            ' Saved as the Excel 97-2003 format with xlNoChange, so the file at this fixed path is
+            ' Saved as the XML Spreadsheet format with xlNoChange, so the file at this fixed path is
             ' read back below.
-            xlWorkbooks.SaveAs(Filename:=System.Windows.Forms.Application.StartupPath & "\temp.xls", FileFormat:=Excel.XlFileFormat.xlExcel8, AccessMode:=Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlNoChange)
+            xlWorkbooks.SaveAs(Filename:=System.Windows.Forms.Application.StartupPath & "\temp.xls", FileFormat:=Excel.XlFileFormat.xlXMLSpreadsheet, AccessMode:=Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlNoChange)
 
             xlWorkbooks.Close()
 
@@ -110,13 +115,16 @@ Partial Public Class frm_FinancialTaggingAOC4
             ' original file from sourcePath.
             Try
                 Try
-                    xlWorkbooks.Close()
-                    xlAppz.Quit()
-
-                    Marshal.ReleaseComObject(xlWorkbooks)
-                    Marshal.ReleaseComObject(xlAppz)
-                    xlWorkbooks = Nothing
-                    xlAppz = Nothing
+                    If xlWorkbooks IsNot Nothing Then
+                        xlWorkbooks.Close()
+                        Marshal.ReleaseComObject(xlWorkbooks)
+                        xlWorkbooks = Nothing
+                    End If
+                    If xlAppz IsNot Nothing Then
+                        xlAppz.Quit()
+                        Marshal.ReleaseComObject(xlAppz)
+                        xlAppz = Nothing
+                    End If
 
                 Catch ex3 As Exception
 
@@ -130,7 +138,14 @@ Partial Public Class frm_FinancialTaggingAOC4
                     xlWorkbooks = xlAppz.Workbooks.Open(sourcePath)
                 Catch ex2 As Exception
                     MessageBox.Show("Invalid excel file format.")
+                    xlWorkbooks = Nothing
                 End Try
+                If xlWorkbooks Is Nothing Then
+                    xlAppz.Quit()
+                    Marshal.ReleaseComObject(xlAppz)
+                    xlAppz = Nothing
+                    Exit Try
+                End If
 
 
                 Dim xlWorkSheets As Excel.Sheets = xlWorkbooks.Worksheets
@@ -168,10 +183,10 @@ Partial Public Class frm_FinancialTaggingAOC4
                         Dim tlcnt As Integer
                         tlcnt = xlRange.Columns.Count
                         Dim xcntr1 As Integer
-                        ' Each column of the used range is assigned to Cells(n) by a single index;
-                        ' a 3-column range writes Cells(1) to Cells(3).
+                        ' Each column of the used range is written to the same column of the sheet,
+                        ' from row 1 down.
                         For xcntr1 = 1 To tlcnt Step 1
-                            __nf299791cddd3d6664f667084.Sheets(cntr).Cells(xcntr1).Value = xlRange.Columns(xcntr1).Value
+                            __nf299791cddd3d6664f667084.Sheets(cntr).Range(__nf299791cddd3d6664f667084.Sheets(cntr).Cells(1, xcntr1), __nf299791cddd3d6664f667084.Sheets(cntr).Cells(xlRange.Rows.Count, xcntr1)).Value = xlRange.Columns(xcntr1).Value
                         Next
 
                     Catch ex4 As Exception
@@ -195,9 +210,14 @@ Partial Public Class frm_FinancialTaggingAOC4
 
             Catch ex5 As Exception
                 '***To kill the exact process of Excel***
+                Dim excelPid As Integer = 0
+                Try
+                    If xlAppz IsNot Nothing Then GetWindowThreadProcessId(New IntPtr(xlAppz.Hwnd), excelPid)
+                Catch ex6 As Exception
+                End Try
                 Dim theprocess() As Process = System.Diagnostics.Process.GetProcessesByName("EXCEL")
                 For Each proc As Process In theprocess
-                    proc.Kill()
+                    If proc.Id = excelPid Then proc.Kill()
                 Next
 
                 xlWorkbooks = Nothing

@@ -33,6 +33,8 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Application
         Public Property Visible As Boolean
+        ' The stand-in has no window, so it has no window handle.
+        Public ReadOnly Property Hwnd As Integer
         Public ReadOnly Property Workbooks As Workbooks
         ' Excel's clipboard: what the last Range.Copy took, cell by cell, by place in the copied range.
         Friend Clipboard As List(Of KeyValuePair(Of (Row As Integer, Col As Integer), XmlElement))
