@@ -47,7 +47,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                             FillTagEntity(TreeMain1.CurrentNode, TreeComponent11.ActiveCell)
                             ' A failed save leaves the method here, before any parent total or
                             ' view is touched.
-                            If SaveTagging() = False Then Exit Sub
+                            If SaveTagging() = False Then Me.Cursor = Cursors.Default : Exit Sub
 
                             ' These sums and the amounts read above are handed to the total
                             ' helpers. For example, an amount cell of 100 and a sum cell of
@@ -231,7 +231,7 @@ lanjut:
                                 curAmountID = FixNumDBNull(TreeMain1.CurrentNode.Cells(COL_ID_AMOUNT).Value, "Double")
                                 curAmountUSDID = FixNumDBNull(TreeMain1.CurrentNode.Cells(COL_ID_AMOUNTUSD).Value, "Double")
                                 FillTagEntity(TreeMain1.CurrentNode, TreeComponent11.ActiveCell)
-                                SaveTagging()
+                                If SaveTagging() = False Then Me.Cursor = Cursors.Default : Exit Sub
 
                                 mve = FixNumDBNull(TreeMain1.CurrentNode.Cells(COL_ID_SUMCURRENT).Value, "Double")
                                 mvs = FixNumDBNull(TreeMain1.CurrentNode.Cells(COL_ID_SUMCURRENTUSD).Value, "Double")
@@ -343,7 +343,8 @@ lanjut2:
             End If
 
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, FORM_NAME, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
