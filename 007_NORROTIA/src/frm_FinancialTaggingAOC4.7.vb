@@ -92,7 +92,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                 ' previous-year record and FlagN1 set for a mapped record stay set on the next
                 ' section's records.
                 tagBll.Data_finTag.ID = 22
-                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(22).Value, ""))
+                tagBll.Data_finTag.Amount = If(aazp(vxv(sectionNode.Cells(22).Value, "")).Trim = "", 0, CDbl(vxv(sectionNode.Cells(22).Value, "")))
                 tagBll.Data_finTag.FYear = currentFYear
                 tagBll.Data_finTag.ParentElementName = ""
                 tagBll.Data_finTag.AccountName = ""
@@ -103,7 +103,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                 ' The second record for the section is stamped with previousFYear and is the only
                 ' kind that sets FlagN2.
                 tagBll.Data_finTag.ID = 26
-                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(26).Value, ""))
+                tagBll.Data_finTag.Amount = If(aazp(vxv(sectionNode.Cells(26).Value, "")).Trim = "", 0, CDbl(vxv(sectionNode.Cells(26).Value, "")))
                 tagBll.Data_finTag.FYear = previousFYear
                 tagBll.Data_finTag.ParentElementName = ""
                 tagBll.Data_finTag.AccountName = ""
@@ -287,7 +287,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                     debitAmount = 0
                     For Each dri In dr
                         debitAmount = CDbl(vxv(dri.Item("Debet"), ""))
-                        dgv1 = GetNodeByElement(aazp(dr(0).Item("ElementName")))
+                        dgv1 = GetNodeByElement(aazp(dri.Item("ElementName")))
                         ' When no grid node matches, the cell changes are skipped but the record
                         ' is still added for this row.
                         If Not dgv1 Is Nothing Then
@@ -320,7 +320,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                     creditAmount = 0
                     For Each dri In dr
                         creditAmount = CDbl(vxv(dri.Item("Debet"), ""))
-                        dgv2 = GetNodeByElement(aazp(dr(0).Item("ElementName")))
+                        dgv2 = GetNodeByElement(aazp(dri.Item("ElementName")))
                         If Not dgv2 Is Nothing Then
                             creditFirst = CDbl(vxv(dgv2.Cells(19).Value, ""))
                             ' Same rule as the debit side, applied to cells 21 to 26; cell 19 and
