@@ -256,7 +256,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         Dim Browseforfile As New OpenFileDialog()
         Dim FilepdfPath As String = ""
         Dim Filedocfolder As String = ""
-        Browseforfile.InitialDirectory = Environment.SpecialFolder.MyDocuments
+        Browseforfile.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         Browseforfile.Title = "Select Document folder"
         Browseforfile.Filter = "Doc files (*.doc,*.docx)|*.doc*"
         If Browseforfile.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -315,15 +315,22 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ' A new GUID is appended to the stored name, so each open writes a fresh file
                     ' in the startup folder instead of overwriting an earlier copy.
                     Stream = New IO.FileStream(Application.StartupPath & "\" & dsdocuments.Tables("WordDocMaster").Rows(0).Item("DocName") & Guid.NewGuid.ToString & ".docx", IO.FileMode.Create)
-                    If Not IsDBNull(dsdocuments.Tables("WordDocMaster").Rows(0).Item("Document")) Then
-                        myByteArray1 = dsdocuments.Tables("WordDocMaster").Rows(0).Item("Document")
-                        Stream.Write(myByteArray1, 0, myByteArray1.Length)
+                    Try
+                        If Not IsDBNull(dsdocuments.Tables("WordDocMaster").Rows(0).Item("Document")) Then
+                            myByteArray1 = dsdocuments.Tables("WordDocMaster").Rows(0).Item("Document")
+                            Stream.Write(myByteArray1, 0, myByteArray1.Length)
+                            Stream.Close()
+                            Try
+                                mFileName = FileToByteArrayString(New IO.FileInfo(Stream.Name))
+                            Catch ex As Exception
+                            End Try
+                        Else
+                            Stream.Close()
+                            IO.File.Delete(Stream.Name)
+                        End If
+                    Finally
                         Stream.Close()
-                        Try
-                            mFileName = FileToByteArrayString(New IO.FileInfo(Stream.Name))
-                        Catch ex As Exception
-                        End Try
-                    End If
+                    End Try
                     ' mID is taken from the stored row whenever a row exists, even if its document
                     ' bytes are null.
                     mID = CInt(Decrypt(dsdocuments.Tables("WordDocMaster").Rows(0).Item("ID"), "<DECRYPTION_KEY>"))
