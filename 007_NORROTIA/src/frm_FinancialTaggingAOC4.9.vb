@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Collections.Generic
 Imports System.Drawing.Imaging
 Imports W23ACBLL
 Imports W23ACEntity
@@ -37,6 +38,10 @@ Partial Public Class frm_FinancialTaggingAOC4
             Dim inputWb As Excel.Workbook
             Dim xlApp As Excel.Application
             Dim tmpClsid = New Guid("00024500-0000-0000-C000-000000000046")
+            Dim excelIdsBefore As New List(Of Integer)
+            For Each existing As Process In System.Diagnostics.Process.GetProcessesByName("EXCEL")
+                excelIdsBefore.Add(existing.Id)
+            Next
 
             ' Starts a COM server from the CLSID through late binding and treats the result as an
             ' Excel.Application.
@@ -108,10 +113,12 @@ Partial Public Class frm_FinancialTaggingAOC4
                     ' The fallback uses a new instance so nothing is left over from the failed
                     ' attempt.
                     xlApp = Activator.CreateInstance(Type.GetTypeFromCLSID(tmpClsid))
+                    Dim xlBooks As Excel.Workbooks = xlApp.Workbooks
                     Try
-                        inputWb = xlApp.Workbooks.Open(mnb)
+                        inputWb = xlBooks.Open(mnb)
                     Catch exo As Exception
                         Dim dlgr As DialogResult = MessageBox.Show("Error in excel file reading")
+                        Throw
                     End Try
                     Dim WKS As Excel.Sheets = inputWb.Worksheets
                     Dim SheetName As String = ""
@@ -124,7 +131,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                                 xlApp.Visible = False
                                 xlApp.Parent.Windows(1).Visible = False
                             Catch exc As Exception
-                                MessageBox.Show(ex.Message)
+                                MessageBox.Show(exc.Message)
                             End Try
                         End With
                         Dim ss As Excel.Range = XWS.UsedRange
@@ -144,23 +151,23 @@ Partial Public Class frm_FinancialTaggingAOC4
                             Me.fpSpread12.Sheets(intVal).Cells(1, 1).Select()
                             Me.fpSpread12.Sheets(intVal).Cells(1, 1).Paste()
                             Me.fpSpread12.Sheets(intVal).Cells(1, 1).Select()
-                            Me.fpSpread12.Sheets(intVal).ActiveCell.Value = True
                             Dim intCount As Integer = ss.Columns.Count
                             For intLoop As Integer = 1 To intCount
                                 Me.fpSpread12.Sheets(intVal).Columns(intLoop).ColumnID() = ss.Columns(intLoop).ColumnID
                             Next
                         Catch exp As Exception
                         End Try
-                        Me.fpSpread12.Sheets(intVal).ActiveCell.Value = True
                         intVal += 1
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(ss)
                         System.Runtime.InteropServices.Marshal.ReleaseComObject(XWS)
                     Next
-                    ' Close(True) saves any changes back to the source workbook before quitting.
-                    inputWb.Close(True)
+                    ' Close(False) discards any changes so the source workbook is left as it was.
+                    inputWb.Close(False)
                     xlApp.Quit()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(WKS)
 
                     Dim intRef As Integer = Marshal.ReleaseComObject(inputWb)
+                    Marshal.ReleaseComObject(xlBooks)
                     Dim appRef As Integer = Marshal.ReleaseComObject(xlApp)
                     inputWb = Nothing
                     xlApp = Nothing
@@ -169,10 +176,12 @@ Partial Public Class frm_FinancialTaggingAOC4
                     'clear the excel application
                     Dim xlProcess() As Process = System.Diagnostics.Process.GetProcessesByName("EXCEL")
 
-                    ' As a last resort, every process named EXCEL on the machine is killed,
-                    ' including any the user opened themselves.
+                    ' As a last resort, every process named EXCEL that was not already running
+                    ' before this import started is killed.
                     For Each Process As Process In xlProcess
-                        Process.Kill()
+                        If Not excelIdsBefore.Contains(Process.Id) Then
+                            Process.Kill()
+                        End If
                     Next
                     inputWb = Nothing
                     xlApp = Nothing
