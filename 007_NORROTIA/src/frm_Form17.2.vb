@@ -60,6 +60,7 @@ Partial Public Class frm_Form17
         f_WaitFrm.Show()
         Application.DoEvents()
 
+        Try
         Call FillCombo()
         Call PopulateListView()
         Call SetCreatedDatePicker()
@@ -68,11 +69,13 @@ Partial Public Class frm_Form17
         Call Fill_cmb_InvestorType()
         Call Fill_cmb_CertifiedBy()
 
-        ' An exception from any load above skips these lines, so the wait form would stay on
+        ' These lines run even when a load above throws, so the wait form never stays on
         ' screen.
+        Finally
         f_WaitFrm.Hide()
         f_WaitFrm.Dispose()
         Application.DoEvents()
+        End Try
 
     End Sub
 
@@ -101,7 +104,7 @@ Partial Public Class frm_Form17
                     ' Branch "FORT", City "MUMBAI" and ADCode "0001" become "FORT, MUMBAI, 0001, "
                     ' in GetAdName, then "Fort, Mumbai, 0001, " after ProperCase. The trailing
                     ' separator is kept.
-                    cmb_Bank_ADCode.Items.Add(StrConv(GetAdName(CStr(dRow!Branch_Name), CStr(dRow!City_Name), CStr(dRow!ADCode)), VbStrConv.ProperCase, &H409))
+                    cmb_Bank_ADCode.Items.Add(StrConv(GetAdName(CStr(CloseNull(dRow!Branch_Name)), CStr(CloseNull(dRow!City_Name)), CStr(CloseNull(dRow!ADCode))), VbStrConv.ProperCase, &H409))
                     cmb_Bank_ADCode.ItemData.Add(CloseNull(dRow!BranchMaster_ID))
                 Next
             End If
@@ -127,9 +130,9 @@ Partial Public Class frm_Form17
             End If
         End If
 
-        ' Unlike fillBank_ADCode, no item count is checked before index 0 is chosen.
+        ' As in fillBank_ADCode, index 0 is chosen only when the list has items.
         If Form17_ID = 0 Then
-            cmb_InvestorType.SelectedIndex = 0
+            If cmb_InvestorType.Items.Count > 0 Then cmb_InvestorType.SelectedIndex = 0
         Else
             cmb_InvestorType.SelectedValue = DefaultInvestorTypeId
         End If
@@ -151,7 +154,7 @@ Partial Public Class frm_Form17
             End If
         End If
 
-        cmb_CertifiedBy.SelectedIndex = 0
+        If cmb_CertifiedBy.Items.Count > 0 Then cmb_CertifiedBy.SelectedIndex = 0
 
     End Sub
     ''' <summary>
@@ -176,7 +179,7 @@ Partial Public Class frm_Form17
         Dim i As String = ""
         If Not dtFrm17 Is Nothing Then
             If Not dtFrm17.Tables(Tab_InvestorType) Is Nothing Then
-                Dim o() As DataRow = dtFrm17.Tables(Tab_InvestorType).Select("BranchMaster_ID=" & e)
+                Dim o() As DataRow = dtFrm17.Tables(Tab_InvestorType).Select("Sno=" & e)
                 If o.Length > 0 Then
                     i = NullToString(o(0)!InvestorType)
                 End If
@@ -193,7 +196,7 @@ Partial Public Class frm_Form17
         Dim i As String = ""
         If Not dtFrm17 Is Nothing Then
             If Not dtFrm17.Tables(Tab_Chartedas) Is Nothing Then
-                Dim o() As DataRow = dtFrm17.Tables(Tab_Chartedas).Select("BranchMaster_ID=" & e)
+                Dim o() As DataRow = dtFrm17.Tables(Tab_Chartedas).Select("Sno=" & e)
                 If o.Length > 0 Then
                     i = NullToString(o(0)!ChArAs)
                 End If
