@@ -25,6 +25,11 @@ Partial Public Class frm_Form17
     ''' it.
     ''' </summary>
     Dim _Data As DataSet
+    ''' <summary>
+    ''' Set once saved answers have been loaded into the controls; later date changes then keep
+    ''' the user's edits.
+    ''' </summary>
+    Dim _bSavedLoaded As Boolean
     Dim _iTax_Year As Integer
     ''' <summary>
     ''' ValidateForm17 overwrites these with UtilHelper.DateToNumber results: _iFrom_Date from the
@@ -247,7 +252,8 @@ Partial Public Class frm_Form17
     ''' </summary>
     Private Sub ColumnReset_Form() Handles btnReset.Click
         ' Changing dtpFromDate.Value raises ValueChanged, which runs GetData_Form17 when the date
-        ' actually differs. The same holds for cbodeAssessme1 and LoadForm17.
+        ' actually differs; it fetches only while no saved answers have been loaded. The same holds
+        ' for cbodeAssessme1 and LoadForm17.
         dtpFromDate.Value = System.DateTime.Now.Date
         dtpFromDate.Checked = 0
         cbodeAssessme1.Value = System.DateTime.Now.Date
@@ -277,9 +283,10 @@ Partial Public Class frm_Form17
     End Sub
     ''' <summary>
     ''' Fetches the saved answers through Form17_BLL into _Data and loads them at once. It runs
-    ''' whenever dtpFromDate's value changes.
+    ''' whenever dtpFromDate's value changes, but does nothing once saved answers have been loaded.
     ''' </summary>
     Private Sub GetData_Form17() Handles dtpFromDate.ValueChanged
+        If _bSavedLoaded Then Exit Sub
         _Form17_BLL = New W23ACBLL.Form17_BLL()
         _Data = _Form17_BLL.GetData_Form17(PublicVar.sFas_Id, _sFas, _iTax_Year)
         _Form17_BLL = Nothing
@@ -296,6 +303,7 @@ Partial Public Class frm_Form17
         If _Data Is Nothing = 0 Then
             If _Data.Tables(Table_Form17) Is Nothing = 0 Then
                 If _Data.Tables(Table_Form17).Rows.Count > 0 Then
+                    _bSavedLoaded = True
                     ' Loading a picker sets its Value. When the value changes, the ValueChanged
                     ' handlers of dtpFromDate and cbodeAssessme1 run GetData_Form17 or LoadForm17
                     ' during this sequence.
