@@ -153,7 +153,7 @@ Partial Public Class frm_Form18
                 If _ds_CompanyMaster.Tables(ConstantsXbrl.Table_CompanyMaster_Roc).Rows.Count > ConstantsXbrl.RowIndex_First Then
                     ' This value decides whether Sendoption needs its state-based fallback. It
                     ' stays empty when the Roc table is missing or has no rows.
-                    _Form18_Roc_Co_Regn_No = CStr(_ds_CompanyMaster.Tables(ConstantsXbrl.Table_CompanyMaster_Roc).Rows(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_CompanyMaster_Roc_Roc_Co_Regn_No))
+                    _Form18_Roc_Co_Regn_No = CStr(CheckField(_ds_CompanyMaster.Tables(ConstantsXbrl.Table_CompanyMaster_Roc).Rows(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_CompanyMaster_Roc_Roc_Co_Regn_No), ConstantsXbrl.Column_StringField))
                 End If
             End If
             If _ds_CompanyMaster.Tables(ConstantsXbrl.Table_CompanyMaster_value1) IsNot Nothing Then
@@ -303,7 +303,7 @@ Partial Public Class frm_Form18
 
         If _ds_User IsNot Nothing Then
             If _ds_User.Tables(ConstantsXbrl.Table_USERS) IsNot Nothing Then
-                Dim drs() As DataRow = _ds_User.Tables(ConstantsXbrl.Table_USERS).Select(ConstantsXbrl.Column_Users_User_ID & "'" & CStr(Usres_ID))
+                Dim drs() As DataRow = _ds_User.Tables(ConstantsXbrl.Table_USERS).Select(ConstantsXbrl.Column_Users_User_ID & "'" & CStr(Usres_ID) & "'")
                 If drs.Length > ConstantsXbrl.RowIndex_First Then
 
                     Addressfill = GetAddress(CStr(CheckField(drs(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_Users_Name1), ConstantsXbrl.Column_StringField)), CStr(CheckField(drs(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_Users_Name2), ConstantsXbrl.Column_StringField)), CStr(CheckField(drs(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_Users_Name3), ConstantsXbrl.Column_StringField)))
@@ -325,7 +325,7 @@ Partial Public Class frm_Form18
         Dim Addressfill As String = ""
         If _ds_Designation IsNot Nothing Then
             If _ds_Designation.Tables(ConstantsXbrl.Table_Designation_Master) IsNot Nothing Then
-                Dim drs() As DataRow = _ds_Designation.Tables(ConstantsXbrl.Table_Designation_Master).Select(ConstantsXbrl.Column_Designation_Designation_ID & "'" & CStr(DESIGNATION_ID))
+                Dim drs() As DataRow = _ds_Designation.Tables(ConstantsXbrl.Table_Designation_Master).Select(ConstantsXbrl.Column_Designation_Designation_ID & "'" & CStr(DESIGNATION_ID) & "'")
                 If drs.Length > ConstantsXbrl.RowIndex_First Then
 
                     Addressfill = ConvertToString(drs(ConstantsXbrl.RowIndex_First).Item(ConstantsXbrl.Column_Designation_Desig_Name))
