@@ -281,7 +281,7 @@ Partial Public Class frm_Form18
                                 If CType(cbo4001120, ComboBox).Text.Trim = hpv.Trim Then
                                     Me.tlcal00101.SelectTab(A.j.re(252892))
                                     MessageBox.Show(A.k.sj(473876), VVC, A.j.re(252896), A.j.re(252900))
-                                    Dim z16541 As Boolean = CType(cbo4301171, ComboBox).Focus()
+                                    Dim z16541 As Boolean = CType(cbo4001120, ComboBox).Focus()
                                     Return isValid
                                 End If
                             End If
