@@ -495,10 +495,14 @@ Partial Public Class frm_Form18
                     idx = cb_38_2.ItemData.Add(Nvl(rg(d_lab_value), tp_num))
                 Next
             End If
-            ' The index is set to X_Un whatever the number of matched rows, and only when
-            ' dts_det_al exists. Carica_par_ind, by contrast, chooses its index from the item
-            ' count.
-            cb_38_2.SelectedIndex = X_Un
+            ' The index is set to X_Un when at least one row matched, otherwise to the placeholder,
+            ' and only when dts_det_al exists. Carica_par_ind, by contrast, chooses its index from
+            ' the item count.
+            If cb_38_2.Items.Count > X_Un Then
+                cb_38_2.SelectedIndex = X_Un
+            Else
+                cb_38_2.SelectedIndex = x_vuoto
+            End If
         End If
     End Function
 
