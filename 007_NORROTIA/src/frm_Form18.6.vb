@@ -89,8 +89,8 @@ Partial Public Class frm_Form18
             If rad_know.Checked = True Then
                 ' The count check is needed because setting SelectedIndex to 0 on an empty combo
                 ' throws ArgumentOutOfRangeException.
-                If cmb_New_Reptype.Items.Count > 0 Then
-                    cmb_New_Reptype.SelectedIndex = 0
+                If cmb_Exis_Reptype.Items.Count > 0 Then
+                    cmb_Exis_Reptype.SelectedIndex = 0
                 End If
             End If
 
@@ -211,6 +211,7 @@ Partial Public Class frm_Form18
             ' Dispose runs whether or not the wait form was already closed above.
             wait.Dispose()
         Catch ex As Exception
+            If wait IsNot Nothing Then wait.Dispose()
         End Try
     End Sub
 End Class
