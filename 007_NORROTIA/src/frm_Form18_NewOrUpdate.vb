@@ -35,9 +35,9 @@ Public Class frm_Form18_NewOrUpdate
                 For Each record In ds_tableNameFromDataSet.Tables("Inventory_Changes").Rows
                     ITEM = Me.lvw_Form18_2_Data.Items.Add(VB6.Format(record("DocName"), ""))
                     ITEM.SubItems.Add(VB6.Format(record("OriginalDept"), ""))
-                    ' IIf evaluates both arguments, so DESEncrypt runs on every row before the
-                    ' comparison picks either its result or a blank cell.
-                    ITEM.SubItems.Add(IIf(VB6.Format(record("UpdateName"), "") > 0, VB6.Format(WebControlCS.UtilHelper.DESEncrypt(record("UpdateName")), ""), ""))
+                    ' IIf evaluates both arguments, so the name is formatted on every row before the
+                    ' comparison picks either it or a blank cell.
+                    ITEM.SubItems.Add(IIf(VB6.Format(record("UpdateName"), "") <> "", VB6.Format(record("UpdateName"), ""), ""))
                     ' This fourth value fills the zero-width ID column (index 3), which the delete
                     ' and edit paths read back as the document ID.
                     ITEM.SubItems.Add(VB6.Format(record("UpdateTime"), ""))
@@ -77,6 +77,7 @@ Public Class frm_Form18_NewOrUpdate
                         ' Only the Boolean result chooses the message; wbEx is a new holder passed
                         ' along with the call.
                         If BLL.DeleteRec(DocID, UserCenter.DealerCode, wbEx) Then
+                            Me.lvw_Form18_2_Data.SelectedItems(0).Remove()
                             frmWaiting.Close()
                             System.Windows.Forms.Application.DoEvents()
                             Dim dd As DialogResult = MessageBox.Show("删除文档成功", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
