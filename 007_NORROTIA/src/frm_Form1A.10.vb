@@ -163,7 +163,7 @@ Partial Public Class frm_Form1A
                     Dim checkfocus As Boolean
 
                     checkfocus = RadioButton9.Focus()
-
+                    Exit Function
                 End If
 
                 If RadioButton1.Checked = True And RadioButton2.Checked = True Then
@@ -172,7 +172,7 @@ Partial Public Class frm_Form1A
                     ' warning follows.
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToUpper <> "N/A" <> True Then
+                    If ComboBox2.Text.ToUpper <> "N/A" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If Fixed is checked then value should be N/A", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -187,7 +187,7 @@ Partial Public Class frm_Form1A
                 If RadioButton1.Checked = True And RadioButton3.Checked = True Then
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToUpper <> "N/A" <> True Then
+                    If ComboBox2.Text.ToUpper <> "N/A" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If Fixed is checked then value should be N/A", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -201,7 +201,7 @@ Partial Public Class frm_Form1A
                 If RadioButton5.Checked = True And RadioButton3.Checked = True Then
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToLower <> "variable" <> True Then
+                    If ComboBox2.Text.ToLower <> "variable" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If variable is checked for Footnote then value should be variable", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -215,7 +215,7 @@ Partial Public Class frm_Form1A
                 If RadioButton5.Checked = True And RadioButton3.Checked = True Then
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToLower <> "fixed" <> True Then
+                    If ComboBox2.Text.ToLower <> "fixed" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If fixed is checked for Footnote then value should be Fixed", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -229,7 +229,7 @@ Partial Public Class frm_Form1A
                 If RadioButton4.Checked = True And RadioButton2.Checked = True Then
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToLower <> "fixed" <> True Then
+                    If ComboBox2.Text.ToLower <> "fixed" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If fixed is checked for Footnote then value should be Fixed", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -243,7 +243,7 @@ Partial Public Class frm_Form1A
                     tabctl.SelectTab(1)
 
 
-                    If ComboBox2.Text.ToLower <> "variable" <> True Then
+                    If ComboBox2.Text.ToLower <> "variable" Then
                         tabctl.SelectTab(1)
 
                         Dim msgmb As DialogResult
@@ -261,7 +261,7 @@ Partial Public Class frm_Form1A
                     tabctl.SelectTab(1)
 
 
-                    If ComboBox2.Text.ToLower <> "variable" <> True Then
+                    If ComboBox2.Text.ToLower <> "variable" Then
                         tabctl.SelectTab(1)
 
                         MessageBox.Show("If variable and optional are Checked for footnote then value should be variable", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -276,7 +276,7 @@ Partial Public Class frm_Form1A
                 If RadioButton7.Checked = True And RadioButton3.Checked = True Then
                     tabctl.SelectTab(1)
 
-                    If ComboBox2.Text.ToLower <> "fixed" <> True Then
+                    If ComboBox2.Text.ToLower <> "fixed" Then
                         Dim msgmb As DialogResult
 
                         msgmb = MessageBox.Show("If fixed and manditory are Checked for footnote then value should be fixed", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -290,7 +290,7 @@ Partial Public Class frm_Form1A
                     tabctl.SelectTab(1)
 
 
-                    If ComboBox2.Text.ToLower <> "fixed" <> True Then
+                    If ComboBox2.Text.ToLower <> "fixed" Then
                         Dim msgmb As DialogResult
                         msgmb = MessageBox.Show("If fixed and optional are Checked for footnote then value should be fixed", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Dim checkfocus As Boolean
