@@ -195,7 +195,7 @@ Partial Public Class frm_Form1A
             End If
         End If
 
-        If Me.Affiliated_with_FinancialCompanyYesRadioButton.Checked And Me.Affiliated_with_FinancialCompanyNoRadioButton.Checked And ComboBox44.Text.Trim = "investment equitycharacteristics" And ComboBox45.Text.Trim = "" Then
+        If (Me.Affiliated_with_FinancialCompanyYesRadioButton.Checked Or Me.Affiliated_with_FinancialCompanyNoRadioButton.Checked) And ComboBox44.Text.Trim = "investment equitycharacteristics" And ComboBox45.Text.Trim = "" Then
             Me.Form1ATabControl.SelectTab(51)
             ' Uses the same Globals upper length limit as the block above.
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length <= Globals.gc_int_number_of_characters_in_field_in_Plain_English Then
