@@ -188,7 +188,7 @@ Partial Public Class frm_Form1A
         If Me.rb_noobligadodc.Checked = True And Me.rb_persona_nat.Checked = True And Me.cb_tipo_ent.Text.Trim = "compañía de financiamiento" And _
             Me.cb_objsocial.Text.Trim = "distintas de" Then
             Me.TabControl1.SelectTab(respuesta)
-            If (Me.tx_Response.Text.Trim.Length <= 0) Then
+            If (Me.tx_Response.Text.Trim.Length > 0) Then
                 If Not Me.tx_Response.Text.ToLower.Contains("vacío") Then
                     MessageBox.Show(conf_inf_noobl, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Me.tx_Response.Focus()
