@@ -173,7 +173,7 @@ Partial Public Class frm_Form1A
         ' This is the only rule tied to RB_san_alcazar and the only one that selects tab 4.
         If RB_ayuntamiento.Checked And RB_san_alcazar.Checked And CType(CB_municipal, ComboBox).Text.Trim = "membrilla" And CType(CB_concentrar, ComboBox).Text.Trim = "la solana" Then
             TabControl1.SelectTab(4)
-            If CType(TX_acres, TextBox).Text.Trim.Length <= 0 Then
+            If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                 If Not CType(TX_acres, TextBox).Text.ToLower.Contains("si") Then
                     Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE SAN JUAN DE LA VEGA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
@@ -210,10 +210,12 @@ Partial Public Class frm_Form1A
             End If
             Application.DoEvents()
             ' Dispose runs for either result, so the window also goes away when the lookup returns
-            ' False. If an exception is thrown, control jumps to the Catch, which does nothing,
-            ' and Dispose is skipped.
+            ' False. If an exception is thrown, control jumps to the Catch, which disposes the
+            ' window and shows the error.
             frm.Dispose()
         Catch ex As Exception
+            If frm IsNot Nothing Then frm.Dispose()
+            MessageBox.Show(ex.Message, Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
