@@ -57,11 +57,13 @@ Partial Public Class frm_Form1A
 
     End Sub
     ''' <summary>
-    ''' Runs the whole load synchronously on the UI thread. It fires on every KeyDown in
-    ''' Txt_Charger, not only Enter, because the handler takes no arguments and so cannot check
-    ''' which key was pressed.
+    ''' Runs the whole load synchronously on the UI thread. It fires on Btn_Charger clicks and,
+    ''' through Txt_Charger_KeyDown, when Enter is pressed in Txt_Charger.
     ''' </summary>
-    Private Sub Chargement() Handles Btn_Charger.Click, Txt_Charger.KeyDown
+    Private Sub Txt_Charger_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txt_Charger.KeyDown
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then Chargement()
+    End Sub
+    Private Sub Chargement() Handles Btn_Charger.Click
         Dim FRMWait As frm_wait
         Dim Lst_CodeComp As ArrayList
         Dim Lst_Type As ArrayList
