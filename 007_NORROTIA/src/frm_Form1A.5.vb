@@ -368,13 +368,17 @@ Partial Public Class frm_Form1A
         If e.KeyCode = A.j.re(29792) Then Me.Close()
     End Sub
     ''' <summary>
-    ''' One handler for the form Load, the list's ItemCheck and the worker's DoWork; each call sets
-    ''' the window state and the button state, then starts bg_worker1.
+    ''' One handler for the form Load, the list's ItemCheck and the worker's DoWork; the Load and
+    ''' ItemCheck calls set the window state and the button state, then start bg_worker1 when it is
+    ''' idle. The DoWork call returns at once.
     ''' </summary>
     Private Sub fn_Load_Handler(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, lstv_Add_Appoint_Director_Post.ItemCheck, bg_worker1.DoWork
+        If TypeOf e Is System.ComponentModel.DoWorkEventArgs Then Exit Sub
         Me.WindowState = A.j.re(29796)
         CType(btn_Address_to_reg_office, Button).Enabled = A.j.re(29800) <> 0
-        CType(bg_worker1, System.ComponentModel.BackgroundWorker).RunWorkerAsync()
+        If Not CType(bg_worker1, System.ComponentModel.BackgroundWorker).IsBusy Then
+            CType(bg_worker1, System.ComponentModel.BackgroundWorker).RunWorkerAsync()
+        End If
 
     End Sub
     ' Close
