@@ -250,7 +250,7 @@ Partial Public Class frm_Form1A
         ElseIf drpChargeInMCA_Partiallysatisfied.Checked Then
             objForm1A_BLL.Data_Form1A.DataInput = "Partially satisfied"
         ElseIf drpChargeInMCA_Memorandumofsatisfactiononly.Checked Then
-            objForm1A_BLL.Data_Form1A.DataInput = "Partially satisfied"
+            objForm1A_BLL.Data_Form1A.DataInput = "Memorandum of satisfaction only"
         ElseIf drpChargeInMCA_Fullysatisfied.Checked Then
             objForm1A_BLL.Data_Form1A.DataInput = "Fully Satisfied"
         Else
