@@ -21,7 +21,7 @@ Partial Public Class frm_Form1A
     Dim intActionR As Integer
     ''' <summary>
     ''' Progress form for the CIN lookup; CIN_Details creates a new one on every call and closes it
-    ''' after filling the name or when the lookup throws.
+    ''' once the lookup returns or when it throws.
     ''' </summary>
     Dim wait As frm_wait
     ''' <summary>
@@ -162,6 +162,7 @@ Partial Public Class frm_Form1A
         ' list empty.
         WC_Action.Items.Clear()
         WC_Action.ItemData.Clear()
+        WC_Action.ItemData1.Clear()
         If dsBranch.Tables(tnBranch) Is Nothing Then Exit Function
         Dim drCurr() As DataRow = dsBranch.Tables(tnBranch).Select("Action_Name='" & strActionID & "'")
         Dim dtRow As DataRow
@@ -283,6 +284,7 @@ Partial Public Class frm_Form1A
         Else
             txtothers.Text = ""
             txtothers.Enabled = False
+            pnlothers.Enabled = False
             radyes.Checked = False
             radno.Checked = False
         End If
@@ -323,8 +325,8 @@ Partial Public Class frm_Form1A
             Dim objA As Cls_ComPrefil = objPrefill.GetComDetails(txtcin.Text.Trim.ToUpper())
             If txtcin.Text.Trim.ToUpper() = objA.CIN Then
                 txtformname.Text = RemoveNonPrintable(objA.Company_Name.ToString)
-                wait.Close()
             End If
+            wait.Close()
         Catch ex As Exception
             wait.Close()
             MsgBox((ex.Message.ToString))
