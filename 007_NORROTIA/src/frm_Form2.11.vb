@@ -117,7 +117,12 @@ Partial Public Class frm_Form2
             Application.DoEvents()
             kui.Dispose()
         Catch ex As Exception
-
+#If UNIT_TESTING = -1 Then
+#Else
+            MessageBox.Show(ex.Message)
+#End If
+        Finally
+            If kui IsNot Nothing Then kui.Dispose()
         End Try
     End Sub
 End Class
