@@ -31,9 +31,9 @@ Partial Public Class frm_Form2
                 Me.text3.Focus()
                 Return True
             End If
-            ' No tab is selected before this message, so txt_mas011's neighbour txt_mas211 is
-            ' focused on whatever page is currently shown.
+            ' Tab 1 is selected before this message, so txt_mas211 is focused on its own page.
             If Me.txt_mas211.Text.Trim.Length = 0 Then
+                Me.TabCtrl.SelectTab(1)
                 MessageBox.Show("العملة  مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_mas211.Focus()
                 Return True
@@ -72,7 +72,7 @@ Partial Public Class frm_Form2
         ' The chk_0091 to chk_0097 boxes are looked at only while chk_0077 is ticked. When it is
         ' unticked, this whole group is skipped.
         If Me.chk_0077.Checked Then
-            If (Me.chk_0091.Checked = True Or Me.chk_0092.Checked = True Or Me.chk_0093.Checked = True Or Me.chk_0094.Checked = True Or Me.chk_0095.Checked = True Or Me.chk_0096.Checked = True Or Me.chk_0097.Checked = True) Then
+            If Not (Me.chk_0091.Checked = True Or Me.chk_0092.Checked = True Or Me.chk_0093.Checked = True Or Me.chk_0094.Checked = True Or Me.chk_0095.Checked = True Or Me.chk_0096.Checked = True Or Me.chk_0097.Checked = True) Then
                 Me.TabCtrl.SelectTab(2)
                 MessageBox.Show("يجب تسجيل على الاقل شخص واحد", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.chk_0091.Focus()
@@ -464,7 +464,7 @@ Partial Public Class frm_Form2
         ' Column 0 of each row is never read. Only subitems 1 to 4 are used. An empty list leaves
         ' the loop body unrun, so dblTotal1 stays 0.
         For v = 0 To Me.lvw_Items1.Items.Count - 1
-            dblTotal1 = dblTotal1 + (Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(1).Text.Trim, "0") + Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(2).Text.Trim, "0") + Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(3).Text.Trim, "0") + Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(4).Text.Trim, "0"))
+            dblTotal1 = dblTotal1 + (CDbl(Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(1).Text.Trim, "0")) + CDbl(Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(2).Text.Trim, "0")) + CDbl(Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(3).Text.Trim, "0")) + CDbl(Cmn.NZ(Me.lvw_Items1.Items(v).SubItems(4).Text.Trim, "0")))
         Next
         dblTotal2 = 0
         For x = 0 To Me.lvw_Items2.Items.Count - 1
