@@ -5,11 +5,12 @@ Partial Public Class frm_Form2
 
     ''' <summary>
     ''' Windows Forms raises TextChanged on every edit of either box, including each keystroke, so
-    ''' this runs once per change and adds one list row for each matching record every time. The
-    ''' nested checks below stop quietly, leaving the list untouched, when there is no DataSet, no
+    ''' this runs once per change, clears the list and adds one list row for each matching record. The
+    ''' nested checks below stop quietly, leaving the list empty, when there is no DataSet, no
     ''' such table, or too few rows.
     ''' </summary>
     Private Sub FillNonCashList() Handles txtCompanyID.TextChanged, txtTaxYearS.TextChanged
+        lsvNonCash.Items.Clear()
         ' The business-layer object is created for this single call and dropped right after it, so
         ' nothing from it is kept between calls. Only the returned DataSet is kept, in the
         ' class-level dtMain.
