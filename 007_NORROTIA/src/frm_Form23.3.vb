@@ -274,6 +274,7 @@ Partial Public Class frm_Form23
         blnNewInstance = True
         frm.Sendoption("Remove auditor's objections", 0, Auditors_Report_NumGrid1.Items.Count, blnNewInstance, iForm23ID, btnAuditorsReportAdd, btnAuditorsReportAddNew, blnAuditorsReportid)
         Dim dr As DialogResult = frm.ShowDialog()
+        frm.Dispose()
         frm = Nothing
         ' The option controls are recomputed after the dialog closes, whatever DialogResult it
         ' returned.
@@ -338,6 +339,7 @@ Partial Public Class frm_Form23
             Dim dr As DialogResult = frm.ShowDialog()
             ' Unlike Add, editing does not rerun AuditorObjectionControlManupulation; the refresh
             ' button (btnResolutionRefresh) runs it.
+            frm.Dispose()
             frm = Nothing
         End If
     End Sub
