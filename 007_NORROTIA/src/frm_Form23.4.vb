@@ -299,6 +299,7 @@ Partial Public Class frm_Form23
     Private Sub aud()
         ask = New frm_wait
         ask.Show()
+        Try
         ' Gives the wait window a chance to paint before the save work blocks the UI thread.
         Application.DoEvents()
         asl = New W23ACBLL.Form23_BLL
@@ -330,10 +331,12 @@ Partial Public Class frm_Form23
             Dim no As DialogResult = MessageBox.Show(asn.DatabaseError, vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
+        Finally
         ' Drops the business object, so the next save starts from a new one.
         asl = Nothing
         ask.Dispose()
         Application.DoEvents()
+        End Try
     End Sub
 
     ''' <summary>
