@@ -35,6 +35,7 @@ Partial Public Class frm_Form23
     ''' of myds.
     ''' </summary>
     Dim myds1 As DataSet
+    Dim blnLoading As Boolean
 
 
 #End Region
@@ -45,6 +46,7 @@ Partial Public Class frm_Form23
     ''' Checked property to a new value, and then saves every row of the liquidator list.
     ''' </summary>
     Private Sub SetData_List_Of_Person() Handles ctr_Check742.CheckedChanged
+        objBLL = New Form23_BLL
         For i = 0 To lvw_Data_Liquidator_List.Items.Count - 1
             ' Every list item must have at least nine columns, because SubItems 0 through 8 are
             ' read by index.
@@ -65,12 +67,14 @@ Partial Public Class frm_Form23
             ' the same Type and FYear.
             objBLL.AddForm23_Liquidator_List()
         Next
+        objBLL = Nothing
     End Sub
     ''' <summary>
     ''' Runs whenever ctr_Check744 changes state; LoadData_Form23_Data sets that box from column
     ''' FR231007, which can raise this event again.
     ''' </summary>
     Private Sub SetData_Form23() Handles ctr_Check744.CheckedChanged
+        If blnLoading Then Exit Sub
         ' Runs before the txtorg check, so it happens even when nothing is fetched afterwards.
         Call ClearData_Form23()
 
@@ -92,6 +96,9 @@ Partial Public Class frm_Form23
     ''' every run, such a later call only fills controls if myds has been refetched.
     ''' </summary>
     Private Sub LoadData_Form23() Handles cmb_FR231013.SelectedIndexChanged
+        If blnLoading Then Exit Sub
+        blnLoading = True
+        Try
         If Not myds Is Nothing Then
             If Not myds.Tables(FORM23_DATA) Is Nothing Then
 
@@ -114,6 +121,9 @@ Partial Public Class frm_Form23
                 End If
             End If
         End If
+        Finally
+            blnLoading = False
+        End Try
 
         ' Released whether or not any rows were found, so the next load must fetch again.
         myds = Nothing
@@ -165,7 +175,7 @@ Partial Public Class frm_Form23
                     ' A date column holding null or 0 leaves the picker unchecked and keeps its
                     ' current Value; any other value is decoded and converted with CDate, which
                     ' throws if the text is not a date.
-                    If MainUtilHelper.MainUtilHelper.CheckNull(myds.Tables(FORM23_DATA).Rows(0)(MxTxt22), "0") = 0 Then
+                    If CStr(MainUtilHelper.MainUtilHelper.CheckNull(myds.Tables(FORM23_DATA).Rows(0)(MxTxt22), "0")) = "0" Then
                         dtp_FR231012_1.Checked = False
                     Else
                         dtp_FR231012_1.Value = CDate(UtilHelper.ChangeHTMlCode(myds.Tables(FORM23_DATA).Rows(0)(MxTxt22)))
