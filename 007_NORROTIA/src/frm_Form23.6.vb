@@ -372,7 +372,7 @@ Partial Public Class frm_Form23
                 Application.DoEvents()
                 CheckRecordCounterThenExit = True
 
-                alert = MessageBox.Show(strMessageNoCOP, MgtBLL.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+                alert = MessageBox.Show(strMessageNoCOP, MgtBLL.MessageBoxCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             Else
 
                 If cls_XMLGen.Validate() Then
@@ -524,7 +524,10 @@ Partial Public Class frm_Form23
         ' The last argument opens the stamper in append mode, which adds changes after the
         ' original bytes instead of rewriting the document, and creates or overwrites the chosen
         ' output file.
-        Dim pdfStamper As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, New FileStream(SavepdfFileName, FileMode.Create), pdfVersion, True)
+        Dim outStream As FileStream = Nothing
+        Try
+        outStream = New FileStream(SavepdfFileName, FileMode.Create)
+        Dim pdfStamper As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, outStream, pdfVersion, True)
         Dim pdfFormFields As iTextSharp.text.pdf.AcroFields = pdfStamper.AcroFields()
 
         'Bind your XML to your pdf form template 
@@ -539,7 +542,12 @@ Partial Public Class frm_Form23
         ' The stamper is closed before the reader because closing the stamper writes the output
         ' from the reader's content.
         pdfStamper.Close()
-        pdfReader.Close()
+        Finally
+            If outStream IsNot Nothing Then
+                outStream.Close()
+            End If
+            pdfReader.Close()
+        End Try
 
     End Sub
 

@@ -53,7 +53,7 @@ Partial Public Class frm_Form23
     Private Const dblvar_CompanyNo As Integer = 0
     Private Const strFilePropertyDateFormat As String = "yyyyMMddHHmmss"
     Private Const strXMLExtension As String = ".xml"
-    Private Const strMessageNoCOP As String = "No COP details are held for this filing: it is generated without them."
+    Private Const strMessageNoCOP As String = "No COP details are held for this filing. Enter them now? (No generates it without them.)"
     ' Only the XML is shown in the program's demo mode.
     Private ReadOnly Property IsPreviewOnly As Boolean
         Get
