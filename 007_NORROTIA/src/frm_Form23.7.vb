@@ -140,7 +140,7 @@ Partial Public Class frm_Form23
             RB_CompleteFinancialStatement.Enabled = False
             RB_FewFinancialStatement.Checked = False
             RB_FewFinancialStatement.Enabled = False
-            Chk_QualifiedOpinion.Enabled = False
+            Chk_QualifiedOpinion.Enabled = chk_MD_RE.Checked Or chk_TotalComIncOthChanges.Checked
         End If
         ' Called last so the panel state reflects this checkbox's new value.
         ClickOrUncheck_AuditReportNAR_MD_QO()
@@ -161,8 +161,8 @@ Partial Public Class frm_Form23
             chk_MDChkFlag = True
             chk_AsatEnded.Enabled = True
             chk_AsatBegin.Enabled = True
-            ' Each of the three handlers sets Chk_QualifiedOpinion.Enabled from its own checkbox
-            ' alone, so the last one toggled decides it.
+            ' Each of the three handlers keeps Chk_QualifiedOpinion enabled while any of the
+            ' three audit checkboxes is ticked.
             Chk_QualifiedOpinion.Enabled = True
         Else
             chk_MDChkFlag = False
@@ -170,7 +170,7 @@ Partial Public Class frm_Form23
             chk_AsatEnded.Checked = False
             chk_AsatBegin.Enabled = False
             chk_AsatBegin.Checked = False
-            Chk_QualifiedOpinion.Enabled = False
+            Chk_QualifiedOpinion.Enabled = chk_AuditReportNAReservation.Checked Or chk_TotalComIncOthChanges.Checked
         End If
         ClickOrUncheck_AuditReportNAR_MD_QO()
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class frm_Form23
             txt_TotalComIncOthChangesValue.Enabled = False
             cmb_TotalComIncOthChangesRemark.Text = ""
             cmb_TotalComIncOthChangesRemark.Enabled = False
-            Chk_QualifiedOpinion.Enabled = False
+            Chk_QualifiedOpinion.Enabled = chk_AuditReportNAReservation.Checked Or chk_MD_RE.Checked
         End If
         ClickOrUncheck_AuditReportNAR_MD_QO()
     End Sub
@@ -224,7 +224,8 @@ Partial Public Class frm_Form23
             Application.DoEvents()
             ask.Dispose()
         Catch ex As Exception
-
+            If ask IsNot Nothing Then ask.Dispose()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
