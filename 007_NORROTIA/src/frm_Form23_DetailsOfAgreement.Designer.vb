@@ -578,8 +578,8 @@ Partial Class frm_Form23_DetailsOfAgreement
         Me.lbl_DateOfAgreement.Name = "lbl_DateOfAgreement"
         Me.lbl_DateOfAgreement.Size = New System.Drawing.Size(117, 13)
         Me.lbl_DateOfAgreement.TabIndex = 28
-        Me.lbl_DateOfAgreement.Tag = "Directors and Managing employees"
-        Me.lbl_DateOfAgreement.Text = "Title Change Effective "
+        Me.lbl_DateOfAgreement.Tag = "Details of Agreement"
+        Me.lbl_DateOfAgreement.Text = "Date of Agreement"
         '
         'Label18
         '
