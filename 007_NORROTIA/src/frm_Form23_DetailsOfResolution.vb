@@ -174,9 +174,9 @@ Public Class frm_Form23_DetailsOfResolution
     ''' </summary>
     Private Function isValidate() As Boolean
 
-        ' Index 0, the first entry in the combo, is rejected; an index of -1 is not caught by this
-        ' test.
-        If cmb_PurposeOfPassingReso.SelectedIndex = 0 Then
+        ' Index 0, the first entry in the combo, and an index of -1 are rejected; pro mode, whose
+        ' only entry is "Others", skips this test.
+        If isProReso = False AndAlso cmb_PurposeOfPassingReso.SelectedIndex < 1 Then
             Dim dig As DialogResult = MessageBox.Show("Select 'Purpose Of Passing Reso' information", _
                     resources.messages.g_MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim er As Boolean = cmb_PurposeOfPassingReso.Focus
@@ -220,12 +220,14 @@ Public Class frm_Form23_DetailsOfResolution
         frmWait.Show()
         Application.DoEvents()
 
-        AddDetails()
+        Try
+            AddDetails()
 
-        Me.Close()
-
-        frmWait.Close()
-        frmWait.Dispose()
+            Me.Close()
+        Finally
+            frmWait.Close()
+            frmWait.Dispose()
+        End Try
         Application.DoEvents()
 
         Dim i As Boolean = frmMain.qReso.Focus()
@@ -315,9 +317,9 @@ Public Class frm_Form23_DetailsOfResolution
 
             li = frmMain.qReso.Items.Add(Me.cmb_PurposeOfPassingReso.Text)
             If isProReso = False Then
-                ' The purpose code at the selected index is stored as the Tag of Items(0). This
+                ' The purpose code at the selected index is stored as the Tag of the new item. This
                 ' step is skipped in pro mode because that branch fills no ItemData.
-                frmMain.qReso.Items(0).Tag = Me.cmb_PurposeOfPassingReso.ItemData(Me.cmb_PurposeOfPassingReso.SelectedIndex)  'Form23_Purpose Code
+                li.Tag = Me.cmb_PurposeOfPassingReso.ItemData(Me.cmb_PurposeOfPassingReso.SelectedIndex)  'Form23_Purpose Code
             End If
 
             li.SubItems.Add(Me.txt_Reso_SectionNum.Text)
@@ -466,7 +468,7 @@ Public Class frm_Form23_DetailsOfResolution
         ' This returns while FillPurOfReso is rebuilding the list.
         If isComboCheck = True Then Exit Sub
 
-        If Me.cmb_PurposeOfPassingReso.SelectedText <> "Others" Then
+        If Me.cmb_PurposeOfPassingReso.Text <> "Others" Then
             txt_Reso_SectionNum.Text = ""
             txt_Reso_SectionNum_1956.Text = ""
 
