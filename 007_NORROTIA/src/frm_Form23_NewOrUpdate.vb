@@ -168,15 +168,15 @@ Public Class frm_Form23_NewOrUpdate
                             Dim result1 As DialogResult = MessageBox.Show(ENMR.Resource_Err_Info.Form23_06, GlobalVar.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
-                ElseIf e.KeyCode = Keys.Insert Then
-                    wai = New frm_wait()
-                    wai.Show()
-                    Application.DoEvents()
-                    SendTo_Edit()
-                    wai.Dispose()
-                    Application.DoEvents()
                 End If
             End If
+        ElseIf e.KeyCode = Keys.Insert Then
+            Dim insertWait As New frm_wait()
+            insertWait.Show()
+            Application.DoEvents()
+            SendTo_Edit()
+            insertWait.Dispose()
+            Application.DoEvents()
         End If
     End Sub
 
