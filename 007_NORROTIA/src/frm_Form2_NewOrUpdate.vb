@@ -82,7 +82,7 @@ Public Class frm_Form2_NewOrUpdate
     ''' handler does.
     ''' </summary>
     Private Sub frm_Form2_NewOrUpdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not lvw_Form2_Data.Focused Then
             Me.Close()
         End If
     End Sub
