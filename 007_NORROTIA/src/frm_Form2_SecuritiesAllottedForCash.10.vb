@@ -64,10 +64,12 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
     ''' allotment-detail boxes. Whichever control raised the event, it always acts on the
     ''' trustee box only.
     ''' </summary>
-    Private Sub txtNameOfTrustee2Shares1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAllotmentDetail1.TextChanged, txtAllotmentDetail2.TextChanged, txtNameOfTrustee2Shares1.KeyUp, txtAllotmentDetail3.TextChanged, txtAllotmentDetail4.TextChanged, txtAllotmentDetail5.TextChanged, txtAllotmentDetail6.TextChanged, txtAllotmentDetail7.TextChanged
+    Private Sub txtNameOfTrustee2Shares1_KeyUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAllotmentDetail1.TextChanged, txtAllotmentDetail2.TextChanged, txtNameOfTrustee2Shares1.KeyUp, txtAllotmentDetail3.TextChanged, txtAllotmentDetail4.TextChanged, txtAllotmentDetail5.TextChanged, txtAllotmentDetail6.TextChanged, txtAllotmentDetail7.TextChanged
         ' The current text is replaced by its culture-sensitive upper-case form, so typing
         ' "smith" leaves "SMITH". No TextChanged handler is attached to this box, so the
         ' assignment does not re-enter this method.
-        CType(Me.controls("txtNameOfTrustee2Shares1"), TextBox).Text = CType(Me.controls("txtNameOfTrustee2Shares1"), TextBox).Text.ToUpper
+        Dim caret As Integer = txtNameOfTrustee2Shares1.SelectionStart
+        txtNameOfTrustee2Shares1.Text = txtNameOfTrustee2Shares1.Text.ToUpper
+        txtNameOfTrustee2Shares1.SelectionStart = caret
     End Sub
 End Class
