@@ -32,7 +32,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         If CalBSR42_To.Checked Then lbq = Convert.ToInt32(UtilHelper.DateToNumber(CalBSR42_To.Value))
         ' When this check fails, the To picker is unchecked as well as focused, so its rejected
         ' value no longer counts as entered and the user has to pick the end date again.
-        If CalBSR42_To.Checked And lbp < lbq Then
+        If CalBSR42_To.Checked And lbp > lbq Then
             Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604047), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
             CalBSR42_To.Checked = False
             CalBSR42_To.Focus()
