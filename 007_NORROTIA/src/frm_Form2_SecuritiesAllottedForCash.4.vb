@@ -6,18 +6,22 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
 #Region "FORM ELEMENTS HANDLINGS HERE"
 
     ''' <summary>
-    ''' Runs on any key pressed in txtProceed, as well as on button clicks.
+    ''' Runs on Enter pressed in txtProceed, as well as on button clicks; other keys are ignored.
     ''' </summary>
-    Private Sub btnProceed_Click() Handles btnProceed.Click, txtProceed.KeyDown
+    Private Sub btnProceed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnProceed.Click, txtProceed.KeyDown
+        If TypeOf e Is System.Windows.Forms.KeyEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyEventArgs).KeyCode <> System.Windows.Forms.Keys.Enter Then Return
 
         objWait = New frm_wait
         objWait.Show()
         ' Lets the wait window paint before ProcessData blocks the UI thread.
         Application.DoEvents()
-        ProcessData()
-        Me.Close()
-        objWait.Close()
-        objWait.Dispose()
+        Try
+            ProcessData()
+            Me.Close()
+        Finally
+            objWait.Close()
+            objWait.Dispose()
+        End Try
         Application.DoEvents()
 
     End Sub
