@@ -9,9 +9,9 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' When False, every event this handler receives appends a new row to the parent list. When
-    ''' True, it overwrites the row at position indx instead. The handler only reads the flag,
-    ''' so whichever mode it holds applies to every event that fires.
+    ''' When False, the next event this handler receives appends a new row to the parent list. When
+    ''' True, it overwrites the row at position indx instead. After appending, the handler sets
+    ''' the flag to True and indx to the new row, so later events update that row.
     ''' </summary>
     Dim blnAddListViewItem As Boolean
     ''' <summary>
@@ -167,6 +167,8 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' form. The update branch writes only columns 0 to 70, so this value stays as it
             ' was when the row was created.
             dpListVi.SubItems.Add(intSearchSrn)
+            indx = dpListVi.Index
+            blnAddListViewItem = True
 
         Else
             ' Update mode rewrites the existing row in place. The row at indx must already
