@@ -31,6 +31,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         ' Must run before the divisions. A total cleared here stays empty, so its quotient below
         ' is not recomputed and remains blank.
         SyncNormalShareValues()
+        If txt_No_OfSecurities.Text = NA Then Exit Sub
         ' Val reads the leading number of the text, so count "50" with total "1000" gives 1000 /
         ' 50 = 20, written as "20". Val returns 0 for text with no leading number, so such a count
         ' gives a Double division by zero whose text is "Infinity" or "NaN" rather than an
