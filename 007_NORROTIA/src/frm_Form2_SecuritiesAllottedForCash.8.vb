@@ -103,6 +103,9 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
     ''' __n75046585de3d1d05fdf793a3 as the key field.
     ''' </summary>
     Private Sub lby() Handles __nb7586d310e5efb1b7d10a917.CheckedChanged
+        If __nb7586d310e5efb1b7d10a917.Checked = False Then
+            __n5ef358b2b0d9ec7733f53e68.Enabled = True
+        End If
         If __n50cff72c8e550546d661ec23.Checked = True Then
             If lbo = True Then
                 ' As in the first group, the six derived fields are wiped only when lbo is set and
@@ -198,7 +201,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
                 __n5ef358b2b0d9ec7733f53e68.Enabled = False
             Else
                 ' When the other total is blank again, or the option is unchecked, the field is
-                ' not touched here. Unchecking the option leaves its Enabled state as it was.
+                ' not touched here. Unchecking the option unlocks the field in lby.
                 __n5ef358b2b0d9ec7733f53e68.Enabled = True
             End If
         End If
@@ -206,31 +209,42 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         lbw()
         ' Val reads only the leading number, so "1,000" becomes 1 and "abc" becomes 0. For a text
         ' total, the Trim test passes and the result is "0". The count must be above zero, which
-        ' rules out division by zero. A blank total or a zero count leaves the old quotient in
-        ' place.
+        ' rules out division by zero. A blank total or a zero count clears the quotient.
         If __n8f11b05da785e43e713d0377.Text.Trim = "" = False And Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 Then
             ' The Double quotient is converted to text implicitly. For example, a total of 1000
             ' over a count of 400 gives 2.5.
             __n5c6037e17112ad2502ced33a.Text = Val(__n8f11b05da785e43e713d0377.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __n5c6037e17112ad2502ced33a.Text = ""
         End If
         If Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 And __n88a570240d07fd1ed883b7b9.Text.Trim = "" = False Then
             __nf9535535516e208e35e9c0e7.Text = Val(__n88a570240d07fd1ed883b7b9.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __nf9535535516e208e35e9c0e7.Text = ""
         End If
         If Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 And __nab897fbdedfa502b2d839b6a.Text.Trim = "" = False Then
             __n4a64a107f0cb32536e5bce6c.Text = Val(__nab897fbdedfa502b2d839b6a.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __n4a64a107f0cb32536e5bce6c.Text = ""
         End If
         If Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 And __nae592fea7a46588094901044.Text.Trim = "" = False Then
             __nb0dc5c381a7c21a3fa9fdc2b.Text = Val(__nae592fea7a46588094901044.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __nb0dc5c381a7c21a3fa9fdc2b.Text = ""
         End If
         ' When the lock above has emptied __n5ef358b2b0d9ec7733f53e68, this division is skipped,
         ' so __n19d2caac5b173e21e7f0e6a7 stays empty.
         If Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 And __n5ef358b2b0d9ec7733f53e68.Text.Trim = "" = False Then
             __n19d2caac5b173e21e7f0e6a7.Text = Val(__n5ef358b2b0d9ec7733f53e68.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __n19d2caac5b173e21e7f0e6a7.Text = ""
         End If
         ' This is the last pair, with the same rule: it runs only for a count above zero and a
         ' non-blank total.
         If Val(__ndf5a59a3fc11519aaa5e9566.Text) > 0 And __n421dd6c30feb9149b349ae67.Text.Trim = "" = False Then
             __nc8375c97ff4de7ffd388c9d4.Text = Val(__n421dd6c30feb9149b349ae67.Text) / Val(__ndf5a59a3fc11519aaa5e9566.Text)
+        Else
+            __nc8375c97ff4de7ffd388c9d4.Text = ""
         End If
     End Sub
 End Class
