@@ -306,21 +306,25 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
     End Function
 
     ''' <summary>
-    ''' Also wired to lnk_Next.KeyDown, so any key pressed while the link has focus runs the same
-    ''' path as a click.
+    ''' Also wired to lnk_Next.KeyDown, so Enter pressed while the link has focus runs the same
+    ''' path as a click; other keys are ignored.
     ''' </summary>
     Private Sub btn_Next_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Next.Click, lnk_Next.KeyDown
+        If TypeOf e Is System.Windows.Forms.KeyEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyEventArgs).KeyCode <> System.Windows.Forms.Keys.Enter Then Return
         WF_wait = New frm_wait
         ' Application.DoEvents lets the wait window paint before Next_Click, which runs on the UI
         ' thread and keeps the message loop busy until it returns.
         WF_wait.Show()
         Application.DoEvents()
-        Next_Click()
-        ' This form closes before the wait window, so the wait window stays on screen until the
-        ' step form is gone.
-        Me.Close()
-        WF_wait.Close()
-        WF_wait.Dispose()
+        Try
+            Next_Click()
+            ' This form closes before the wait window, so the wait window stays on screen until the
+            ' step form is gone.
+            Me.Close()
+        Finally
+            WF_wait.Close()
+            WF_wait.Dispose()
+        End Try
         ' Processes pending messages so that the closed windows are removed from the screen.
         Application.DoEvents()
     End Sub
