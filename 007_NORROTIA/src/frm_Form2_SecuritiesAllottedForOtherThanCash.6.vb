@@ -29,7 +29,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
     ''' by 4 from field to field and from group to group, and the methods touch separate controls,
     ''' so they can run in any order.
     ''' </summary>
-    Private Sub ToggleCategory1Fields() Handles chkCategory3.CheckedChanged
+    Private Sub ToggleCategory1Fields() Handles chkCategory1.CheckedChanged
 
         ' The five locals hold the raw integers only so each can be tested against zero: any
         ' nonzero value, such as 1 or -1, enables the field, and 0 disables it.
