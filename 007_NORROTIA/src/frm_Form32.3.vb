@@ -93,6 +93,7 @@ Partial Public Class frm_Form32
     ''' </summary>
     Sub frm_Form32_Load()
         fWait = New frm_wait()
+        Try
         fWait.Show()
 
         ' Pumps pending window messages so the wait form can paint before the blocking setup calls
@@ -110,8 +111,10 @@ Partial Public Class frm_Form32
         Load_DataMaster(pint_Form32_ID)
 
 
-        fWait.Hide()
-        fWait.Dispose()
+        Finally
+            fWait.Hide()
+            fWait.Dispose()
+        End Try
 
 
         ' Lets the screen repaint the area the wait form covered before control returns to the
