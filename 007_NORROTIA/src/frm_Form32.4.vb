@@ -45,10 +45,10 @@ Partial Public Class frm_Form32
             End If
         End If
 
-        If cmb_F12A021.Items.Count = 1 Then
+        If cmb_F12A021.Items.Count > 0 Then
             cmb_F12A021.SelectedIndex = 0
         Else
-            cmb_F12A021.SelectedIndex = 1
+            cmb_F12A021.SelectedIndex = -1
         End If
 
     End Sub
