@@ -124,8 +124,10 @@ Partial Public Class frm_Form32
 
                 result = MessageBox.Show(ErrorMsg(EMSG.Exe0046) & (i + 1) & (vbNewLine & "Do You Want Save Address?"), VVC, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Error)
 
-                Me.dgv_Dirsdetails.Focus()
-                Exit Function
+                If result = System.Windows.Forms.DialogResult.Cancel Then
+                    Me.dgv_Dirsdetails.Focus()
+                    Exit Function
+                End If
             End If
         Next
 
@@ -266,6 +268,7 @@ Partial Public Class frm_Form32
         frmwait = New frm_wait()
         frmwait.Show()
         Application.DoEvents()
+        Try
         objform32bll = New Form32_BLL
         objwebtelerr = BrasatiaException.BrasatiaException.getNewObject
 
@@ -307,7 +310,9 @@ Partial Public Class frm_Form32
         End If
         ' The business object is dropped so the next save starts with a new one.
         objform32bll = Nothing
-        frmwait.Dispose()
+        Finally
+            frmwait.Dispose()
+        End Try
         Application.DoEvents()
     End Sub
 
@@ -422,10 +427,10 @@ Partial Public Class frm_Form32
                 objform32bll.Data_Form32_DirDtls.FrmType = FormType
                 objform32bll.Data_Form32_DirDtls.FYear = FYear
 
-                ' Only rows with a non-empty AppointDin are added; Hashtable.Add throws if two
-                ' such checked rows share the same ID value.
+                ' Only rows with a non-empty AppointDin are added; a later checked row with the
+                ' same ID value replaces the earlier entry.
                 If NullToValue(Me.dgv_Dirsdetails.Rows(iCount).Cells(colHdr_Dirsdetails_AppointDin.Index).Value, "").ToString.Trim.Length > 0 Then
-                    ghTable.Add(NullToValue(Me.dgv_Dirsdetails.Rows(iCount).Cells(colHdr_Dirsdetails_ID.Index).Value, "0"), NullToValue(Me.dgv_Dirsdetails.Rows(iCount).Cells(colHdr_Dirsdetails_AppointDin.Index).Value, ""))
+                    ghTable(NullToValue(Me.dgv_Dirsdetails.Rows(iCount).Cells(colHdr_Dirsdetails_ID.Index).Value, "0")) = NullToValue(Me.dgv_Dirsdetails.Rows(iCount).Cells(colHdr_Dirsdetails_AppointDin.Index).Value, "")
 
                 End If
 
