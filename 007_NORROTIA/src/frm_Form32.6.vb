@@ -59,7 +59,7 @@ Partial Public Class frm_Form32
         For i As Integer = 1 To dgv_NonDirDtls.Rows.Count - 2
             ' A ticked column 1 sends the full row with FlagN2 = 2; an unticked row is sent only
             ' when cell 7 is greater than zero, and then only with FlagN4 = 2 and the ID taken
-            ' from cell 8.
+            ' from cell 7.
             If dgv_NonDirDtls.Item(1, i).Value = True Then
                 bff.Data_Form32_NonDirDtls.FlagN2 = 2
                 bff.Data_Form32_NonDirDtls.NameOfDir = cmn(dgv_NonDirDtls.Rows(i).Cells(2).Value)
@@ -79,7 +79,7 @@ Partial Public Class frm_Form32
 
             ElseIf dgv_NonDirDtls.Item(7, i).Value > 0 Then
                 bff.Data_Form32_NonDirDtls.FlagN4 = 2
-                bff.Data_Form32_NonDirDtls.ID = CInt(dgv_NonDirDtls.Rows(i).Cells(8).Value)
+                bff.Data_Form32_NonDirDtls.ID = CInt(dgv_NonDirDtls.Rows(i).Cells(7).Value)
                 bff.AddForm32_NonDirDtls_List()
             End If
         Next
@@ -92,9 +92,9 @@ Partial Public Class frm_Form32
     ''' Nothing add nothing, and a Tag of any other type fails the implicit conversion to ArrayList.
     ''' </summary>
     Private Sub bgt()
-        For i As Integer = 0 To dgv_OthrEntities.Rows.Count - 1
+        For i As Integer = 0 To dgv_NonDirDtls.Rows.Count - 1
             bfw = New ArrayList
-            bfw = dgv_OthrEntities.Rows(i).Tag
+            bfw = dgv_NonDirDtls.Rows(i).Tag
             If bfw IsNot Nothing Then
                 For Each r As Form32_OthrEntities In bfw
                     bff.Data_Form32_OthrEntities.CIN = r.CIN
@@ -208,11 +208,11 @@ Partial Public Class frm_Form32
                     If bfx.Length > 0 Then
                         Dim i As Integer, j As Integer
                         For i = 0 To bfx.Length - 1
-                            ' The target grid row comes from the two characters at positions 13
-                            ' and 14 of Flag_C1, so a value ending in "07" fills row 7; non-digit
+                            ' The target grid row comes from the characters after the 15-character
+                            ' prefix of Flag_C1, so "NonDirDtlsGrid-7" fills row 7; non-digit
                             ' characters make CInt throw, and an index past the last row throws as
                             ' well.
-                            j = CInt(bfx(i)(c_Flag_C1).ToString().Substring(13, 2))
+                            j = CInt(bfx(i)(c_Flag_C1).ToString().Substring(15))
                             If j.ToString().Trim().Length > 0 Then
                                 ' A Flag_N7 of 0 ticks column 1; this is the tick bgs later checks
                                 ' when deciding whether to send the full row.
