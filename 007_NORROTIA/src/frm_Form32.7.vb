@@ -65,6 +65,7 @@ Partial Public Class frm_Form32
         Dim frm As New Frm_chklistdir
         Dim result As DialogResult
         result = frm.ShowDialog()
+        frm.Dispose()
         frm = Nothing
     End Sub
 
@@ -91,7 +92,8 @@ Partial Public Class frm_Form32
             frmwait.Dispose()
 
         Catch ex As Exception
-
+            If Not frmwait Is Nothing Then frmwait.Dispose()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
