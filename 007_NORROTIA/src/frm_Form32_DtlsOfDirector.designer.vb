@@ -580,9 +580,9 @@ Partial Class frm_Form32_DtlsOfDirector
         Me.grpBox_Chrman_ExDir_NonExDir.Controls.Add(Me.chk_NonExecDirector)
         Me.grpBox_Chrman_ExDir_NonExDir.Controls.Add(Me.chk_ExecDirector)
         Me.grpBox_Chrman_ExDir_NonExDir.Controls.Add(Me.chk_Chairman)
-        Me.grpBox_Chrman_ExDir_NonExDir.Location = New System.Drawing.Point(1297, 706)
+        Me.grpBox_Chrman_ExDir_NonExDir.Location = New System.Drawing.Point(240, 600)
         Me.grpBox_Chrman_ExDir_NonExDir.Name = "grpBox_Chrman_ExDir_NonExDir"
-        Me.grpBox_Chrman_ExDir_NonExDir.Size = New System.Drawing.Size(337, 45)
+        Me.grpBox_Chrman_ExDir_NonExDir.Size = New System.Drawing.Size(490, 45)
         Me.grpBox_Chrman_ExDir_NonExDir.TabIndex = 220
         Me.grpBox_Chrman_ExDir_NonExDir.TabStop = False
         '
