@@ -356,9 +356,9 @@ Public Class frm_Form32_DtlsOfDirector
             End If
 
 
-            ' Rejects chk_Chairman together with chk_NonExecDirector when chk_ExecDirector is
-            ' unticked. For example, Chairman with Exec passes, and Chairman with NonExec fails.
-            If chk_Chairman.Checked = True And chk_ExecDirector.Checked = False And chk_NonExecDirector.Checked = True Then
+            ' Rejects chk_Chairman when neither chk_ExecDirector nor chk_NonExecDirector is
+            ' ticked. For example, Chairman with Exec or NonExec passes, and Chairman alone fails.
+            If chk_Chairman.Checked = True And chk_ExecDirector.Checked = False And chk_NonExecDirector.Checked = False Then
                 Dim result6 As DialogResult
                 result6 = MessageBox.Show("Please select the Type of Director", gMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 chk_Chairman.Focus()
@@ -546,9 +546,12 @@ Public Class frm_Form32_DtlsOfDirector
     ''-- This Method writes the values of the controls into the grid row
     Private Sub AddRow()
         ''--- Nature of transaction
+        frm_Form32.grd_Director.Rows(eRow_Num).Cells(3).Value = ""
+        frm_Form32.grd_Director.Rows(eRow_Num).Cells(4).Value = ""
+        frm_Form32.grd_Director.Rows(eRow_Num).Cells(5).Value = ""
         If rdb_Appointment.Checked = True Then
-            ' Each transaction type has its own cell: 3, 4 or 5. Only the chosen one is written
-            ' here, and the other two are not cleared. controlDataForDirectorMaster tests 3, then
+            ' Each transaction type has its own cell: 3, 4 or 5. All three are cleared first, and
+            ' only the chosen one is then written. controlDataForDirectorMaster tests 3, then
             ' 4, then 5 and takes the first match.
             frm_Form32.grd_Director.Rows(eRow_Num).Cells(3).Value = "AP01"
         ElseIf rdb_Cessation.Checked = True Then
@@ -702,13 +705,13 @@ Public Class frm_Form32_DtlsOfDirector
         End If
 
         ''-- Another person holding the directorship
-        If frm_Form32.grd_Director.Rows(eRow_Num).Cells(12).Value = "Yes" Then
+        If frm_Form32.grd_Director.Rows(eRow_Num).Cells(12).Value = "Y" Then
             ' Only the three values tested here restore a category selection. Any other value in
             ' cell 12 leaves the combo empty from the reset.
             cmb_Category.Text = "Yes"
         ElseIf frm_Form32.grd_Director.Rows(eRow_Num).Cells(12).Value = "N" Then
             cmb_Category.Text = "No"
-        ElseIf frm_Form32.grd_Director.Rows(eRow_Num).Cells(12).Value = "No Other Person" Then
+        ElseIf frm_Form32.grd_Director.Rows(eRow_Num).Cells(12).Value = "NOP" Then
             cmb_Category.Text = "No Other Person"
         End If
 
