@@ -101,8 +101,8 @@ Public Class frm_Form32_IntrstInOthrEntities
     End Sub
 
     ''' <summary>
-    ''' Writes from grid index 0 upward, which lines up with the rows it adds only because it runs
-    ''' when no stored rows were loaded and the grid starts empty. CIN goes to cell 1, ENTITY to 2,
+    ''' Writes each result into the grid row that Rows.Add returns for it; it runs only when no
+    ''' stored rows were loaded. CIN goes to cell 1, ENTITY to 2,
     ''' DESIGNATION to 3, SHAREHOLDING to 4, CHANGE_WITHIN_ENTITY to 5 and OTHERS to 6, each passed
     ''' through CommonFun.Decrypt.
     ''' </summary>
@@ -115,6 +115,7 @@ Public Class frm_Form32_IntrstInOthrEntities
 
                     For Each dtr_Row In dsPreloadData.Tables("Form3Details").Rows
                         Dim i As Integer = grd_InterestDetails.Rows.Add()
+                        rowIndex = i
                         grd_InterestDetails.Rows(rowIndex).Cells(1).Value = CommonFun.Decrypt(dtr_Row("CIN"), StrConvEncKey)
                         grd_InterestDetails.Rows(rowIndex).Cells(2).Value = CommonFun.Decrypt(dtr_Row("ENTITY"), StrConvEncKey)
                         grd_InterestDetails.Rows(rowIndex).Cells(3).Value = CommonFun.Decrypt(dtr_Row("DESIGNATION"), StrConvEncKey)
@@ -222,8 +223,7 @@ Public Class frm_Form32_IntrstInOthrEntities
                     End If
                 Next
                 If Not HasFilled Then
-                    rowIndex = grd_InterestDetails.Rows.Count
-                    grd_InterestDetails.Rows.Add()
+                    rowIndex = grd_InterestDetails.Rows.Add()
                     grd_InterestDetails.Rows(rowIndex).Cells(1).Value = dirlist.CIN_FCRN
                     grd_InterestDetails.Rows(rowIndex).Cells(2).Value = dirlist.Company_Name
                 End If
@@ -345,15 +345,15 @@ Public Class frm_Form32_IntrstInOthrEntities
 
     ''' <summary>
     ''' Checks rows from index 1 up and stops at the first failure, showing a message, colouring
-    ''' that cell red and returning False. rows counts loop passes, so its check fires on the second
-    ''' pass, at i = 2, and marks column 0 of that row.
+    ''' that cell red and returning False. rows counts rows whose column 0 check box is ticked, so
+    ''' its check fires at the second ticked row and marks column 0 of that row.
     ''' </summary>
     Private Function Validate_form32_OthrEntities() As Boolean
         Validate_form32_OthrEntities = False
 
         Dim rows As Integer = 0
         For i As Integer = 1 To grd_InterestDetails.Rows.Count - 1
-            rows = rows + 1
+            If grd_InterestDetails.Item(0, i).Value = True Then rows = rows + 1
             If rows = 2 Then
                 Dim str_message As DialogResult = MessageBox.Show("All Row Flag True", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Item(0, i).Style.BackColor = Color.Red
@@ -402,9 +402,9 @@ Public Class frm_Form32_IntrstInOthrEntities
 
             If Not CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey) Is Nothing Then
                 If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey).ToString.Trim.Length > 0 Then
-                    ' The comparison is late-bound, so the percentage text is converted to a
-                    ' number: "150" fails and "100" passes.
-                    If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey) > 100 Then
+                    ' The percentage text must be numeric and is converted to a number: "150"
+                    ' and "1..2" fail and "100" passes.
+                    If Not IsNumeric(CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey)) OrElse CDbl(CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey)) > 100 Then
                         Dim str_message As DialogResult = MessageBox.Show("Please Enter Valid Change within the Companies (as a percentage)", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         grd_InterestDetails.Rows(i).Cells(5).Style.BackColor = Color.Red
                         grd_InterestDetails.Focus()
@@ -495,7 +495,7 @@ Public Class frm_Form32_IntrstInOthrEntities
 
             For Each objt In Me.arrList_DataOE
                 Dim row As New DataGridViewRow()
-                grd_InterestDetails.Rows.Add(row)
+                rowindex = grd_InterestDetails.Rows.Add(row)
                 If rowindex.ToString.Trim.Length > 0 Then
                     isPrefill = False
                     grd_InterestDetails.Rows(rowindex).Cells(1).Value = CommonFun.Decrypt(objt.CIN, StrConvEncKey)
@@ -529,7 +529,7 @@ Public Class frm_Form32_IntrstInOthrEntities
     ''' </summary>
     Private Sub grd_InterestDetails_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd_InterestDetails.CellValueChanged
 
-        If CurrentCol = 0 Then
+        If CurrentCol = 0 AndAlso (CurrentRow < 0) = False Then
             If grd_InterestDetails.Item(0, CurrentRow).Value = True Then
                 For intcntr As Integer = 1 To grd_InterestDetails.Rows.Count - 1
                     If intcntr <> CurrentRow Then
