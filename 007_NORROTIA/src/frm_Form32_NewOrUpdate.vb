@@ -76,7 +76,7 @@ Public Class frm_Form32_NewOrUpdate
                     item = Me.lvw_Form32_Data.Items.Add(NZ(dr(taf_IE_ActualFileFields2.I_ActualFileID)))
                     ' IIf evaluates both branches before it chooses one, so check_negative_array
                     ' runs even when the empty string is used.
-                    item.SubItems.Add(IIf(NZ(dr(taf_IE_ActualFileFields2.I_FileOriginalName)) > 0, NZ(UtilHelper.check_negative_array(dr(taf_IE_ActualFileFields2.I_FileOriginalName))), ""))
+                    item.SubItems.Add(IIf(NZ(dr(taf_IE_ActualFileFields2.I_FileOriginalName)).ToString().Length > 0, NZ(UtilHelper.check_negative_array(dr(taf_IE_ActualFileFields2.I_FileOriginalName))), ""))
                     item.SubItems.Add(NZ(dr(taf_IE_ActualFileFields2.Dt_FileDate)))
 
                 Next
@@ -184,9 +184,9 @@ Public Class frm_Form32_NewOrUpdate
             ' Replaces the global editor form, so any code that holds GV_frmForm32 now sees this
             ' new instance.
             GV_frmForm32 = New frm_Form32()
-            ' Val reads the leading numeric part of the third column's text, and returns 0 if
+            ' Val reads the leading numeric part of the first (ID) column's text, and returns 0 if
             ' there is none.
-            GV_frmForm32.Sendoption(TableNames.Taqaguf_IE_ActualFile, Val(Me.lvw_Form32_Data.SelectedItems(0).SubItems(2).Text))
+            GV_frmForm32.Sendoption(TableNames.Taqaguf_IE_ActualFile, Val(Me.lvw_Form32_Data.SelectedItems(0).SubItems(0).Text))
             ' Making the editor an MDI child keeps it inside the main window rather than as a
             ' separate top-level form.
             GV_frmForm32.MdiParent = GV_mdiMain
@@ -293,9 +293,9 @@ Public Class frm_Form32_NewOrUpdate
 
         If e.KeyCode = Keys.Delete Then
             If Me.lvw_Form32_Data.SelectedItems.Count > 0 Then
-                ' The ID for deletion is taken from the third column. CInt throws if NZ returns
+                ' The ID for deletion is taken from the first column. CInt throws if NZ returns
                 ' text that is not numeric.
-                URES = CInt(NZ(Me.lvw_Form32_Data.SelectedItems(0).SubItems(2).Text))
+                URES = CInt(NZ(Me.lvw_Form32_Data.SelectedItems(0).SubItems(0).Text))
                 ' The default button is Button2 (No), so pressing Enter on the prompt does not
                 ' delete.
                 Dim answer = MessageBox.Show(SystemSureDeleteMsg, GV_Msgboxsystemname, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -314,6 +314,7 @@ Public Class frm_Form32_NewOrUpdate
                         If form32bll.DeleteRec(URES, GV_XBRLPeriodID, webex) Then
                             ' LoadLVW shows and disposes its own wait form, separate from the one
                             ' opened above.
+                            waitform.Dispose()
                             LoadLVW()
                             MessageBox.Show(SystemSucessDeleteMsg, GV_Msgboxsystemname, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -332,12 +333,12 @@ Public Class frm_Form32_NewOrUpdate
         ElseIf e.KeyCode = Keys.F4 Then
             ' This wait form stays open while Update runs, and Update creates its own wait form on
             ' top of it.
-            waitform = New frm_wait
-            waitform.Show()
+            Dim keyWait As frm_wait = New frm_wait
+            keyWait.Show()
             Application.DoEvents()
 
             Update()
-            waitform.Dispose()
+            keyWait.Dispose()
             Application.DoEvents()
 
         End If
