@@ -121,11 +121,11 @@ Partial Public Class frm_Form5
 
     ''' <summary>
     ''' Sums two amount fields into a total field whenever either one changes. For example, 120.5
-    ''' and 30 give "150.5". Both texts must convert to Double; CType on empty or non-numeric text
+    ''' and 30 give "150.5". An empty text counts as zero; CType on non-numeric text
     ''' raises InvalidCastException.
     ''' </summary>
     Private Sub cme(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __n5ed9f33e4b004682e03bed14.TextChanged, __n2ecc640698d4b261e06ed01d.TextChanged
-        Dim st As Double = CType(CType(__n2ecc640698d4b261e06ed01d, TextBox).Text, Double) + CType(CType(__n5ed9f33e4b004682e03bed14, TextBox).Text, Double)
+        Dim st As Double = TextToDouble(CType(__n2ecc640698d4b261e06ed01d, TextBox).Text) + TextToDouble(CType(__n5ed9f33e4b004682e03bed14, TextBox).Text)
         CType(__nd10c8375d0a88efd1bb0fa1a, TextBox).Text = CType(st, String)
     End Sub
 
@@ -136,6 +136,7 @@ Partial Public Class frm_Form5
     Private Sub cmj()
         ' The text is trimmed before conversion, so " 0 " counts as zero. The text must still
         ' convert to Double.
+        If CType(__n58f7b0780592032e4d8602a3, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__n58f7b0780592032e4d8602a3, TextBox).Text.Trim, Double)
         If amount = 0 Then
             ' Emptying the rate raises its TextChanged. cmr then skips the product because its own
@@ -151,10 +152,11 @@ Partial Public Class frm_Form5
     End Sub
 
     ''' <summary>
-    ''' The same zero lock for the second group. Here the quantity's TextChanged reaches only this
-    ''' lock, not the product in cms, so the amount is recomputed only when the rate changes.
+    ''' The same zero lock for the second group. Its product is in cms, which runs on either the
+    ''' quantity or the rate.
     ''' </summary>
     Private Sub cmk()
+        If CType(__n76003d0023ae381a7c0a88a2, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__n76003d0023ae381a7c0a88a2, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__ne7d8059f4dab08d0644e81d8, TextBox).Text = ""
@@ -172,6 +174,7 @@ Partial Public Class frm_Form5
     ''' it.
     ''' </summary>
     Private Sub cml()
+        If CType(__nffe679bb831c95b67dc17819, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__nffe679bb831c95b67dc17819, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__nbd4fc42a21f1f860a1030e6e, TextBox).Text = ""
@@ -185,6 +188,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the third product group. Its product is in cmt.
     ''' </summary>
     Private Sub cmm()
+        If CType(__n128989930f03905ed4506023, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__n128989930f03905ed4506023, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__ne3e334b9572c1ffaa6f92aee, TextBox).Text = ""
@@ -201,6 +205,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the group whose product is in cmu.
     ''' </summary>
     Private Sub cmn()
+        If CType(__n3e60aa79a49adc360cb6fd1b, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__n3e60aa79a49adc360cb6fd1b, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__nde02a9e3b3e97b411fae5869, TextBox).Text = ""
@@ -217,6 +222,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the group whose product is in cmv.
     ''' </summary>
     Private Sub cmo()
+        If CType(__ne0c06eba2f471b2fd8b6b4c8, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__ne0c06eba2f471b2fd8b6b4c8, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__n34a6d9e79e0e668b4d0283fa, TextBox).Text = ""
@@ -233,6 +239,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the group whose product is in cmw.
     ''' </summary>
     Private Sub cmp()
+        If CType(__nd5ed949ae07bd0a886af07b6, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__nd5ed949ae07bd0a886af07b6, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__nea46a36dd6711d4b9757a4a3, TextBox).Text = ""
@@ -249,6 +256,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the group whose product is in cmx.
     ''' </summary>
     Private Sub cmq()
+        If CType(__n73907589101a7e8ab83178e7, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__n73907589101a7e8ab83178e7, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__n9fdded952da6a0b5e0b5caa9, TextBox).Text = ""
@@ -266,6 +274,7 @@ Partial Public Class frm_Form5
     ''' The zero lock for the group whose product is in cmy.
     ''' </summary>
     Private Sub cmr()
+        If CType(__nac9e61d54eb6967e212c06aa, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__nac9e61d54eb6967e212c06aa, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__ne1a664df756c35c7ec9b5c83, TextBox).Text = ""
@@ -283,6 +292,7 @@ Partial Public Class frm_Form5
     ''' raises that field's TextChanged, which runs the sum again.
     ''' </summary>
     Private Sub cms()
+        If CType(__nce175b867a1e88f9a5799858, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__nce175b867a1e88f9a5799858, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__n2ecc640698d4b261e06ed01d, TextBox).Text = ""
@@ -296,6 +306,7 @@ Partial Public Class frm_Form5
     ''' The same lock for the second addend of that sum.
     ''' </summary>
     Private Sub cmt()
+        If CType(__nd388221116240aed3ee378a5, TextBox).Text.Trim = "" Then Exit Sub
         Dim amount As Double = CType(CType(__nd388221116240aed3ee378a5, TextBox).Text.Trim, Double)
         If amount = 0 Then
             CType(__n5ed9f33e4b004682e03bed14, TextBox).Text = ""
@@ -307,11 +318,13 @@ Partial Public Class frm_Form5
 
 
     ''' <summary>
-    ''' On each key press in the code field, the whole text is replaced with its uppercase form. The
-    ''' conversion works on the text as it stands when KeyDown fires.
+    ''' On each key release in the code field, the whole text is replaced with its uppercase form. The
+    ''' conversion works on the text as it stands when KeyUp fires, and the caret is put back.
     ''' </summary>
-    Private Sub cmf(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __ne52a17ac92fe77c8d553d5a4.KeyDown
+    Private Sub cmf(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __ne52a17ac92fe77c8d553d5a4.KeyUp
+        Dim pos As Integer = CType(__ne52a17ac92fe77c8d553d5a4, TextBox).SelectionStart
         CType(__ne52a17ac92fe77c8d553d5a4, TextBox).Text = CType(__ne52a17ac92fe77c8d553d5a4, TextBox).Text.ToUpper
+        CType(__ne52a17ac92fe77c8d553d5a4, TextBox).SelectionStart = pos
     End Sub
 
     ''' <summary>
@@ -422,10 +435,10 @@ Partial Public Class frm_Form5
 
 
     ''' <summary>
-    ''' Only the rate field's TextChanged triggers this product. A change to the quantity alone does
-    ''' not update the amount until the rate is edited again.
+    ''' Quantity times rate for the second group, triggered by either the quantity or the rate
+    ''' field's TextChanged.
     ''' </summary>
-    Private Sub cms(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __ne7d8059f4dab08d0644e81d8.TextChanged
+    Private Sub cms(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __ne7d8059f4dab08d0644e81d8.TextChanged, __n76003d0023ae381a7c0a88a2.TextChanged
         If CType(__n76003d0023ae381a7c0a88a2, TextBox).Text <> "" And CType(__ne7d8059f4dab08d0644e81d8, TextBox).Text <> "" Then
             CType(__n83891d7fe85c33e52c8b4e58, TextBox).Text = CType(CType(__n76003d0023ae381a7c0a88a2, TextBox).Text, Double) * CType(CType(__ne7d8059f4dab08d0644e81d8, TextBox).Text, Double)
         End If
@@ -535,13 +548,18 @@ Partial Public Class frm_Form5
     End Sub
 
     ''' <summary>
-    ''' Writes the first field minus the second into a result field whenever either changes. Both
-    ''' texts must convert to Double.
+    ''' Writes the first field minus the second into a result field whenever either changes. An
+    ''' empty text counts as zero; any other text must convert to Double.
     ''' </summary>
     Private Sub cnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles __n332078622e9d44ebffd2e1df.TextChanged, __n5ef358b2b0d9ec7733f53e68.TextChanged
         ' For example, 100 and 40 give "60". A larger second value gives a negative result, such
         ' as 40 and 100 giving "-60".
-        Dim st As Double = CType(CType(__n332078622e9d44ebffd2e1df, TextBox).Text, Double) - CType(CType(__n5ef358b2b0d9ec7733f53e68, TextBox).Text, Double)
+        Dim st As Double = TextToDouble(CType(__n332078622e9d44ebffd2e1df, TextBox).Text) - TextToDouble(CType(__n5ef358b2b0d9ec7733f53e68, TextBox).Text)
         CType(__nbd3dd7a61e34584edd374ac1, TextBox).Text = CType(st, String)
     End Sub
+
+    Private Function TextToDouble(ByVal t As String) As Double
+        If t.Trim = "" Then Return 0
+        Return CType(t, Double)
+    End Function
 End Class
