@@ -110,22 +110,22 @@ Partial Public Class frm_Form5
                 If Not demoflag Then
                     Dim openFileDialog1 As New SaveFileDialog
                     openFileDialog1.Title = "Select a XML File"
-                    openFileDialog1.Filter = "XML Files|*.xml"
-                    openFileDialog1.FileName = "Form5 BS " & W23ACXSRG1.companynm & "_signed_" & DateTime.Now.ToString("dd-MM-yyyy") & ".xml"
+                    openFileDialog1.Filter = "PDF Files|*.pdf"
+                    openFileDialog1.FileName = "Form5 BS " & W23ACXSRG1.companynm & "_signed_" & DateTime.Now.ToString("dd-MM-yyyy") & ".pdf"
                     Dim result As DialogResult = openFileDialog1.ShowDialog
                     If result = Windows.Forms.DialogResult.OK Then
                         Try
                             ' The PDF is written to the chosen path and opened with its default
-                            ' program, then the temporary XML is deleted; any exception stops this
-                            ' sequence, shows its message and leaves the XML in place.
+                            ' program; any exception stops this sequence and shows its message.
+                            ' The temporary XML is deleted once the dialog and this work have ended.
                             generateform(ActiveDirectory_A, openFileDialog1.FileName, xmlSaveLocation)
                             Dim proc As Process = Process.Start(openFileDialog1.FileName)
-                            File.Delete(xmlSaveLocation)
                             Me.Close()
                         Catch ex As Exception
                             Dim res As DialogResult = MessageBox.Show(ex.Message)
                         End Try
                     End If
+                    File.Delete(xmlSaveLocation)
                 Else
                     Dim filefrm As New frm_demoform
                     Dim demores As DialogResult = filefrm.ShowDialog()
@@ -187,8 +187,8 @@ Partial Public Class frm_Form5
             frml = New frm_wait
             frml.Show()
             Application.DoEvents()
-            ' The success message appears only when the call returns True; any exception is
-            ' swallowed, which can leave the wait form open.
+            ' The success message appears only when the call returns True; any exception closes
+            ' the wait form and shows its message.
             If W23ACDUTIL.Onlinevalidate("SH 7 (BS)", "SH7", "SH7") Then
                 frml.Close()
                 Dim sdd As DialogResult = MessageBox.Show("Zip file successfully generated")
@@ -196,6 +196,8 @@ Partial Public Class frm_Form5
             Application.DoEvents()
             frml.Dispose()
         Catch ex As Exception
+            If frml IsNot Nothing Then frml.Close()
+            Dim res As DialogResult = MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
