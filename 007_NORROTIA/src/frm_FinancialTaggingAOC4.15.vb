@@ -181,12 +181,12 @@ Partial Public Class frm_FinancialTaggingAOC4
 
     ''' <summary>
     ''' Shows a hover tip with a stored value: the GenNewValue29 entry of the row's Tag over the
-    ''' element column, or its GenOldValue29 entry over the label column. Any RowIndex of 0 or
-    ''' below returns early, so the header and the first row never show a tip.
+    ''' element column, or its GenOldValue29 entry over the label column. A negative RowIndex (the
+    ''' header) returns early.
     ''' </summary>
     Private Sub mor(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvMain.CellMouseEnter, btnViewValue.Click
 
-        If e.RowIndex <= 0 Then Exit Sub
+        If e.RowIndex < 0 Then Exit Sub
 
         If e.ColumnIndex = GenElement29 Then
             If CStr(Me.dgvMain.Rows(e.RowIndex).Tag(GenNewValue29)).Trim.Length > 0 Then
