@@ -38,10 +38,10 @@ Public Class frm_CreateUser
                 Return
             End If
         End If
-        ' Under Option Compare Text these equality tests ignore case, and the trimming ignores
+        ' These equality tests are ordinal, so case counts, and the trimming ignores
         ' outer spaces. The trimmed text is what gets encrypted below. Either mismatch shows the
         ' same message and focuses the first password box.
-        If (txt_Password.Text.Trim = txt_conf_pass.Text.Trim) = False Or (txt_admin_pass.Text.Trim = txt_admin_Conf_pass.Text.Trim) = False Then
+        If String.Equals(txt_Password.Text.Trim, txt_conf_pass.Text.Trim, StringComparison.Ordinal) = False Or String.Equals(txt_admin_pass.Text.Trim, txt_admin_Conf_pass.Text.Trim, StringComparison.Ordinal) = False Then
             MessageBox.Show("برجاء إعادة كتابة كلمة المرور صحيحة", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Dim rt As Boolean = txt_Password.Focus
             Return
