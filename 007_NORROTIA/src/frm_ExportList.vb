@@ -16,8 +16,8 @@ Public Class frm_ExportList
     Dim vError As BrasatiaException.BrasatiaException
 
     ''' <summary>
-    ''' MeetId text of the row last clicked in the list; the delete menu item, button and Delete key
-    ''' all read it.
+    ''' MeetId text of the row last clicked in the list, or of the focused row when Delete is pressed;
+    ''' the delete menu item, button and Delete key all read it.
     ''' </summary>
     Dim vBoard As String
     Dim vfrm_wait As frm_wait
@@ -182,6 +182,7 @@ Public Class frm_ExportList
     Private Sub lvw_BoardMasterList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_BoardMasterList.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Goes through the same confirmation as the button and the context menu.
+            If Me.lvw_BoardMasterList.FocusedItem IsNot Nothing Then vBoard = Me.lvw_BoardMasterList.FocusedItem.SubItems(4).Text
             DeleteRecord(CInt(PublicProcedure.Nz(vBoard, "0")))
         End If
     End Sub
