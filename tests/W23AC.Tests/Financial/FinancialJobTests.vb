@@ -212,6 +212,31 @@ Namespace Financial
             Assert.Equal("100", Field(Of TextBox)(again, "txt_frmTotal").Text)
         End Sub
 
+        ' A box holding no number counts as 0 in the total, and is saved so.
+        <Fact>
+        Public Sub EquityShareBreakupSavesABoxHoldingNoNumberAsTheTotalCountsIt()
+            Dim frm As New frm_EquityShareBreakup
+            frm.SendOption("EQUITY")
+            Open(frm)
+            Field(Of TextBox)(frm, "txt_frmCntrlStGovt").Text = "60"
+            Field(Of TextBox)(frm, "txt_frmOthers").Text = "40"
+            Field(Of TextBox)(frm, "txt_frmVenCap").Text = "nil"
+            Click(frm, "btn_save")
+            Assert.Equal(13, Rows("SELECT * FROM EquityShareBreakup WHERE Fyear = 2023").Count)
+        End Sub
+
+        ' Saved twice with No and no stored row, the year keeps one general row.
+        <Fact>
+        Public Sub DetailsWrtCompaniesNewSavedTwiceWithNoKeepsOneGeneralRow()
+            Dim frm As New frm_DetailswrtCompaniesNew
+            frm.SendOption("Equity Capital")
+            Open(frm)
+            Field(Of RadioButton)(frm, "rb_WhthrCmpnyOrderAppl_No").Checked = True
+            Click(frm, "btn_save")
+            Click(frm, "btn_save")
+            Assert.Equal(1, Rows("SELECT * FROM tblGeneralInfo").Count)
+        End Sub
+
         <Fact>
         Public Sub SpecifiedBankNotesAddUpSaveOnceAndGoToTheNextPage()
             gg_MdiMain = New MdiMain

@@ -78,6 +78,24 @@ Namespace Meetings
             Assert.Empty(list.Items)
         End Sub
 
+        ' Delete removes the meeting the arrow keys moved to, not the one clicked before.
+        <Fact>
+        Public Sub ExportListDeleteKeyDeletesTheFocusedMeeting()
+            SeedMeetings()
+            Exec("INSERT INTO BoardMeeting (CompanyCode, BoardMeeting_Place) VALUES ('1', 'Pune')")
+            Dim host = Shown(New frmWrdAutomation)
+            host.SendOption(0)
+            Dim f As New frm_ExportList
+            f.Sendoption()
+            Shown(f)
+            Dim list = Field(Of ListView)(f, "lvw_BoardMasterList")
+            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(3).Text = "Mumbai").Focused = True
+            Run(f, "lvw_BoardMasterList_Click", list, EventArgs.Empty)
+            list.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(3).Text = "Pune").Focused = True
+            Run(f, "lvw_BoardMasterList_KeyDown", list, New KeyEventArgs(Keys.Delete))
+            Assert.Equal({"Mumbai"}, Texts(list, 3))
+        End Sub
+
         ' The board meeting document opens from the drafting window with what Sendoption loaded into its
         ' controls; showing it builds no second set over them. (Its save stops at the hidden Isvalid.)
         <Fact>
