@@ -341,6 +341,23 @@ Namespace Financial
             Assert.True(Field(Of RadioButton)(again, "rb_WhthrCmpnyOrderAppl_Yes").Checked)
         End Sub
 
+        ' Each answer of a clause can be chosen, and is shown again: here No.
+        <Fact>
+        Public Sub DetailsWrtCompaniesSavesTheAnswerNoAndShowsItAgain()
+            Dim frm As New frm_DetailswrtCompanies
+            frm.SendOption("AOC-4")
+            Open(frm)
+            AnswerAll(frm)
+            Dim fixedAssets = Field(Of ComboBox)(frm, "txt_Fixed_Assets")
+            fixedAssets.SelectedIndex = fixedAssets.FindStringExact("No")
+            Click(frm, "btn_save")
+
+            Dim again As New frm_DetailswrtCompanies
+            again.SendOption("AOC-4")
+            Open(again)
+            Assert.Equal("No", Field(Of ComboBox)(again, "txt_Fixed_Assets").Text)
+        End Sub
+
         <Fact>
         Public Sub DetailsWrtCompaniesNewSaveForTheYearShowAgainAndGoOn()
             gg_MdiMain = New MdiMain

@@ -97,6 +97,19 @@ Namespace Utilities
         End Sub
 
         <Fact>
+        Public Sub CreateUserRefusesAConfirmationTypedInOtherCase()
+            Dim form = Open(Of frm_CreateUser)()
+            Field(Of TextBox)(form, "txt_UserName").Text = "clerk"
+            Field(Of TextBox)(form, "txt_Password").Text = "pw1"
+            Field(Of TextBox)(form, "txt_conf_pass").Text = "PW1"
+            Field(Of TextBox)(form, "txt_admin_pass").Text = "adm1"
+            Field(Of TextBox)(form, "txt_admin_Conf_pass").Text = "adm1"
+            Field(Of Button)(form, "Btn_Save").PerformClick()
+            form.Close()
+            Assert.Equal({"برجاء إعادة كتابة كلمة المرور صحيحة"}, m_Messages.ToArray())
+        End Sub
+
+        <Fact>
         Public Sub AdminPasswordOptionsOpenTheirScreensAfterTheRightPassword()
             Dim form = Open(Of frm_CreateUser)()
             SaveUser(form, "clerk")
