@@ -48,5 +48,15 @@ Namespace EForms1
             Next
             Assert.StartsWith("Select a XML File:", Messages.Single())
         End Sub
+
+        <Fact>
+        Public Sub Form5DifferenceCountsAnEmptyAmountAsZero()
+            Launch(Main, "ITRRIT_Form5")
+            Dim frm = Opened(Of frm_Form5)()
+            ' The first amount typed while the one taken from it is still empty: the result is that amount.
+            Field(Of TextBox)(frm, "__n5ef358b2b0d9ec7733f53e68").Text = ""
+            Field(Of TextBox)(frm, "__n332078622e9d44ebffd2e1df").Text = "100"
+            Assert.Equal("100", Field(Of TextBox)(frm, "__nbd3dd7a61e34584edd374ac1").Text)
+        End Sub
     End Class
 End Namespace

@@ -122,6 +122,15 @@ Namespace Meetings
             Assert.Throws(Of NullReferenceException)(Sub() item.PerformClick())
         End Sub
 
+        ' Load meeting on the extract screen before any meeting data is there leaves it as it is.
+        <Fact>
+        Public Sub ExtractMinutesLoadMeetingWithNoMeetingDataDoesNotFail()
+            Dim f As New frm_ExtractMinutBM
+            m_UnderTest.Add(f)
+            Dim ex = Record.Exception(Sub() Run(f, "subloadBoardMeetingData"))
+            Assert.Null(ex)
+        End Sub
+
         ' The committee launcher asks for the company's committee meetings of the year chosen; with none
         ' it opens a blank committee master in the main window. (Saving one stops at the committee
         ' entities' hidden table names.)
