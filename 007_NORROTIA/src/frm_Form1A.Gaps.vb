@@ -64,6 +64,7 @@ Partial Class frm_Form1A
         If values.ContainsKey(drpChargeInMCA_Activeinall) Then
             drpChargeInMCA_Activeinall.Checked = (values(drpChargeInMCA_Activeinall) = "Active in all")
             drpChargeInMCA_Partiallysatisfied.Checked = (values(drpChargeInMCA_Activeinall) = "Partially satisfied")
+            drpChargeInMCA_Memorandumofsatisfactiononly.Checked = (values(drpChargeInMCA_Activeinall) = "Memorandum of satisfaction only")
             drpChargeInMCA_Fullysatisfied.Checked = (values(drpChargeInMCA_Activeinall) = "Fully Satisfied")
         End If
         If values.ContainsKey(rdoGSMExemption_Notified) Then
