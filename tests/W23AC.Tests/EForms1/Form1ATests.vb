@@ -63,5 +63,17 @@ Namespace EForms1
             Assert.Single(Messages)
             Assert.True(Field(Of TabControl)(frm, "tabctrl_Appointment").SelectedTab.Contains(Field(Of Control)(frm, "lstv_Statn_Promotr_registred")))
         End Sub
+
+        <Fact>
+        Public Sub Form1ASavesTheMemorandumChargeStatusAsItself()
+            ' The "Memorandum of satisfaction only" charge status is saved under its own text, not as "Partially satisfied".
+            Launch(Main, "CompanyMst")
+            Dim frm = Opened(Of frm_Form1A)()
+            Press(Field(Of RadioButton)(frm, "drpChargeInMCA_Memorandumofsatisfactiononly"))
+            Press(Field(Of CheckBox)(frm, "chk_Save_Form1A"))
+            Dim rows = Query("SELECT * FROM Form1A").Rows.Cast(Of DataRow)()
+            Assert.Contains(rows, Function(r) r("DataInput").ToString = "Memorandum of satisfaction only")
+            Assert.DoesNotContain(rows, Function(r) r("DataInput").ToString = "Partially satisfied")
+        End Sub
     End Class
 End Namespace
