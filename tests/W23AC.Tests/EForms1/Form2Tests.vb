@@ -61,5 +61,31 @@ Namespace EForms1
             Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text = "1000"
             Assert.Equal("1000|10", Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text & "|" & Field(Of TextBox)(frm, "txt_Nominal_Per_Security_2").Text)
         End Sub
+
+        ' A letter typed while the Next link has focus neither runs the next step nor closes the screen.
+        <Fact>
+        Public Sub OtherThanCashStaysOpenWhenALetterIsTypedOnNext()
+            Dim frm As New frm_Form2_SecuritiesAllottedForOtherThanCash
+            frm.Sendoption(0, 0, False, 0)
+            frm.Show()
+            Pump()
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Field(Of Control)(frm, "lnk_Next"), {New KeyEventArgs(Keys.A)})
+            Pump()
+            Assert.False(frm.IsDisposed)
+        End Sub
+
+        ' A trustee name typed in lower case on the cash allotment screen turns to capitals, the caret staying where it was.
+        <Fact>
+        Public Sub CashTrusteeNameTypedIsCapitalised()
+            Dim frm As New frm_Form2_SecuritiesAllottedForCash
+            frm.Sendoption(0, 0, False, 0)
+            frm.Show()
+            Pump()
+            Dim box = Field(Of TextBox)(frm, "txtNameOfTrustee2Shares1")
+            box.Text = "smith"
+            box.SelectionStart = 5
+            GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.H)})
+            Assert.Equal("SMITH|5", box.Text & "|" & box.SelectionStart)
+        End Sub
     End Class
 End Namespace
