@@ -98,9 +98,10 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
     End Sub
 
     ''' <summary>
-    ''' Apart from the button, any key press in txt_KeyInput also closes the form.
+    ''' Apart from the button, Enter pressed in txt_KeyInput also closes the form; other keys are ignored.
     ''' </summary>
     Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click, txt_KeyInput.KeyPress
+        If TypeOf e Is System.Windows.Forms.KeyPressEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyPressEventArgs).KeyChar <> ChrW(13) Then Return
         Me.Close()
     End Sub
 
@@ -114,10 +115,11 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
     End Sub
 
     ''' <summary>
-    ''' The reset runs only when DResetIsValid returns True. Key presses in txt_KeyInput go through
-    ''' the same check.
+    ''' The reset runs only when DResetIsValid returns True. Enter pressed in txt_KeyInput goes
+    ''' through the same check; other keys are ignored.
     ''' </summary>
     Private Sub btn_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Reset.Click, txt_KeyInput.KeyDown
+        If TypeOf e Is System.Windows.Forms.KeyEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyEventArgs).KeyCode <> System.Windows.Forms.Keys.Enter Then Return
         If DResetIsValid() Then
             Call Reset_Values_Click()
         End If
