@@ -90,10 +90,11 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         End If
     End Sub
     ''' <summary>
-    ''' Besides btncancel's click, this also handles btnrevise.KeyPress, so any key press on that
-    ''' button closes the form.
+    ''' Besides btncancel's click, this also handles btnrevise.KeyPress, so Enter pressed on that
+    ''' button closes the form; other keys are ignored.
     ''' </summary>
     Private Sub btncancel_Click(sender As System.Object, e As System.EventArgs) Handles btncancel.Click, btnrevise.KeyPress
+        If TypeOf e Is System.Windows.Forms.KeyPressEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyPressEventArgs).KeyChar <> ChrW(13) Then Return
         Me.Close()
     End Sub
     ''' <summary>
@@ -105,10 +106,11 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         End If
     End Sub
     ''' <summary>
-    ''' Runs on btnprevious's click and on btnrevise.KeyDown, and calls reviseData only when
+    ''' Runs on btnprevious's click and on Enter in btnrevise (other keys are ignored), and calls reviseData only when
     ''' validateform2allotted returns True, so failed validation saves nothing.
     ''' </summary>
     Private Sub rev_no_Click(sender As Object, e As EventArgs) Handles btnprevious.Click, btnrevise.KeyDown
+        If TypeOf e Is System.Windows.Forms.KeyEventArgs AndAlso DirectCast(e, System.Windows.Forms.KeyEventArgs).KeyCode <> System.Windows.Forms.Keys.Enter Then Return
         If validateform2allotted Then
             reviseData()
         End If
