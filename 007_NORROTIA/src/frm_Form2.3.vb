@@ -315,9 +315,10 @@ Partial Public Class frm_Form2
     End Sub
 
     ''' <summary>
-    ''' This also handles btn_Other.KeyPress, so any key typed on btn_Other closes the form.
+    ''' This also handles btn_Other.KeyPress, so Enter typed on btn_Other closes the form; other keys are ignored.
     ''' </summary>
     Private Sub CloseButtonLst_Securities_to_whom_shares_allotted_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click, btn_Other.KeyPress
+        If TypeOf e Is KeyPressEventArgs AndAlso DirectCast(e, KeyPressEventArgs).KeyChar <> ChrW(13) Then Return
         Me.Close()
     End Sub
 
@@ -407,10 +408,11 @@ Partial Public Class frm_Form2
     End Sub
 
     ''' <summary>
-    ''' This also handles btn_Other.KeyDown. The guard checks the cash list, not ListView1, so no
+    ''' This also handles Enter on btn_Other (other keys are ignored). The guard checks the cash list, not ListView1, so no
     ''' other-than-cash row can be added until the cash list has at least one row.
     ''' </summary>
     Private Sub btn_AddOtherThanCash_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_AddOtherThanCash.Click, btn_Other.KeyDown
+        If TypeOf e Is KeyEventArgs AndAlso DirectCast(e, KeyEventArgs).KeyCode <> Keys.Enter Then Return
         If Me.lst_Securities_to_whom_shares_allotted_for_cash.Items.Count = 0 Then
             Me.TABCON.SelectTab(1)
             Dim REs As DialogResult = MessageBox.Show(getValueFromMRM(CONST_MISSING_VALUE_NOTIFCATION), LBL_APP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Warning)
