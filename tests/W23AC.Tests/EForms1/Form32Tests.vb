@@ -57,6 +57,29 @@ Namespace EForms1
         End Sub
 
         <Fact>
+        Public Sub Form32SavesTwoTickedDirectorsEachWithAnAppointedDIN()
+            Query("INSERT INTO Form32_DirDtls (_NameOfDir_Main, _DINOfDir_Main, Designation) VALUES ('Ravi Kumar', '01234567', 'Director')")
+            Query("INSERT INTO Form32_DirDtls (_NameOfDir_Main, _DINOfDir_Main, Designation) VALUES ('Asha Rao', '07654321', 'Director')")
+            Launch(Main, "Form32_CheckORadd")
+            Dim frm = Opened(Of frm_Form32)()
+            AssertPlaced(Field(Of TextBox)(frm, "txt_ResoNum")).Text = "R-12"
+            ' Both directors of the master data ticked, each ceasing with a DIN appointed in their place.
+            Dim grid = AssertPlaced(Field(Of DataGridView)(frm, "dgv_Dirsdetails"))
+            Dim col = Function(h As String) grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = h).Index
+            For i = 0 To 1
+                grid.CurrentCell = grid.Rows(i).Cells(col("Select")) : grid.CurrentCell.Value = True
+                grid.Rows(i).Cells(col("Cessation Date")).Value = New Date(2020, 6, 30)
+                grid.Rows(i).Cells(col("Appointed DIN")).Value = "0765432" & i
+            Next
+            AssertPlaced(Field(Of WebControl.WebCombo)(frm, "cmb_DigiSignedBy")).Text = "Ravi Kumar"
+            Messages.Clear()
+            Press(Field(Of Button)(frm, "btn_save"))
+            ' The save gets past staging the two new directors and reports its result once.
+            Assert.NotNull(Field(Of Hashtable)(frm, "ghTable"))
+            Assert.Single(Messages)
+        End Sub
+
+        <Fact>
         Public Sub DIR12ChecklistOpensTheTickedDocumentFromItsTemplate()
             CopyShipped("WordForm")
             Dim chk As New Frm_chklistdir
