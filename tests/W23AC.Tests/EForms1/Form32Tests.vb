@@ -80,6 +80,18 @@ Namespace EForms1
         End Sub
 
         <Fact>
+        Public Sub DirectorDetailsOffersTheDirectorCategoryItsAppointmentCheckNeeds()
+            Dim frm As New frm_Form32_DtlsOfDirector
+            m_UnderTest.Add(frm)
+            frm.Show()
+            Pump()
+            ' An appointment is refused until one of these is ticked, so they must be within reach.
+            For Each name In {"chk_Chairman", "chk_ExecDirector", "chk_NonExecDirector"}
+                AssertPlaced(Field(Of CheckBox)(frm, name))
+            Next
+        End Sub
+
+        <Fact>
         Public Sub DIR12ChecklistOpensTheTickedDocumentFromItsTemplate()
             CopyShipped("WordForm")
             Dim chk As New Frm_chklistdir
