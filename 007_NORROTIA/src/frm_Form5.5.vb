@@ -93,11 +93,11 @@ Partial Public Class frm_Form5
         End If
 
         ' Applies only when RadioButton1 or RadioButton14 is checked together with RadioButton26.
-        ' The trimmed TextBox56 is rejected only at exactly 19 characters; 18 or 20 pass.
+        ' The trimmed TextBox56 is rejected unless it has exactly 19 characters; 18 or 20 fail.
         If CType(RadioButton1, RadioButton).Checked = True Or _
             CType(RadioButton14, RadioButton).Checked = True Then
             If CType(RadioButton26, RadioButton).Checked = True Then
-                If CType(TextBox56, TextBox).Text.Trim.Length = 19 Then
+                If CType(TextBox56, TextBox).Text.Trim.Length <> 19 Then
                     TabControl1.SelectTab(4)
                     MessageBox.Show("选择电子信箱只能19个字符组成", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Dim bl As Boolean = CType(TextBox56, TextBox).Focus()
@@ -107,10 +107,10 @@ Partial Public Class frm_Form5
         End If
 
         If CType(RadioButton1, RadioButton).Checked = True Then
-            ' NzStr runs before Trim. The check rejects exactly 10 characters: "1234567890" fails
-            ' while "123456789" passes. No SelectTab call precedes this warning, so the current
+            ' NzStr runs before Trim. The check rejects more than 10 characters: "12345678901" fails
+            ' while "1234567890" passes. No SelectTab call precedes this warning, so the current
             ' tab stays selected.
-            If NzStr(CType(TextBox9, TextBox).Text).Trim.Length = 10 Then
+            If NzStr(CType(TextBox9, TextBox).Text).Trim.Length > 10 Then
                 Dim ans As DialogResult = _
                  MessageBox.Show("总代码不能超过10位", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 CType(TextBox9, TextBox).Focus()
@@ -208,7 +208,7 @@ Partial Public Class frm_Form5
         End If
 
         ' Reuses v1tmp1 to v1tmp3 for TextBox11 against TextBox13 under RadioButton1, or against
-        ' TextBox18 under RadioButton2, with the same ElseIf precedence. On failure TextBox14 is
+        ' TextBox18 under RadioButton2, with the same ElseIf precedence. On failure TextBox11 is
         ' the box cleared and focused.
         v1tmp1 = CDbl(vxv(CType(TextBox11, TextBox).Text.Trim, "联网上传审核备案事项"))
         v1tmp2 = CDbl(vxv(CType(TextBox13, TextBox).Text.Trim, "联网上传审核备案事项"))
@@ -217,8 +217,8 @@ Partial Public Class frm_Form5
             If v1tmp1 <> v1tmp2 Then
                 TabControl1.SelectTab(4)
                 MessageBox.Show("您选择的是主表，则二级单位代码应与单位代码相等", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                CType(TextBox14, TextBox).Text = ""
-                Dim bl As Boolean = CType(TextBox14, TextBox).Focus()
+                CType(TextBox11, TextBox).Text = ""
+                Dim bl As Boolean = CType(TextBox11, TextBox).Focus()
                 Return False
             End If
         ElseIf CType(RadioButton2, RadioButton).Checked = True Then
@@ -226,8 +226,8 @@ Partial Public Class frm_Form5
                 TabControl1.SelectTab(4)
                 Dim ans As DialogResult = _
                  MessageBox.Show("您选择的是主表，则二级单位代码应与单位代码相等", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                CType(TextBox14, TextBox).Text = ""
-                CType(TextBox14, TextBox).Focus()
+                CType(TextBox11, TextBox).Text = ""
+                CType(TextBox11, TextBox).Focus()
                 Return False
             End If
         End If
@@ -566,15 +566,15 @@ Partial Public Class frm_Form5
             End If
 
             ' Reuses v1 and v2: v1 from dateTimePicker6, v2 from dateTimePicker3, and it fails
-            ' when v1 is greater. If dateTimePicker6 is unticked, v1 still holds dateTimePicker4's
-            ' number from the step above.
+            ' when v1 is greater. It runs only when both dateTimePicker6 and dateTimePicker3 are
+            ' ticked.
             If dateTimePicker6.Checked = True Then
                 v1 = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dateTimePicker6.Value))
             End If
             If dateTimePicker3.Checked = True Then
                 v2 = Convert.ToInt32(WebControlCS.UtilHelper.DateToNumber(dateTimePicker3.Value))
             End If
-            If dateTimePicker3.Checked = True Then
+            If dateTimePicker3.Checked = True And dateTimePicker6.Checked = True Then
                 If v1 > v2 Then
                     TabControl1.SelectTab(12)
                     Dim ans As DialogResult = _
@@ -587,11 +587,11 @@ Partial Public Class frm_Form5
         End If
 
         ' Under RadioButton3, dateTimePicker1 is compared by calendar day with dateTimePicker5 and
-        ' then dateTimePicker7. A dateTimePicker1 later than either fails, the same day passes,
+        ' then dateTimePicker7. A dateTimePicker1 earlier than either fails, the same day passes,
         ' and nothing is unticked; only focus moves.
         If CType(RadioButton3, RadioButton).Checked = True Then
             If dateTimePicker5.Checked And dateTimePicker1.Checked Then
-                If dateTimePicker1.Value.Date > dateTimePicker5.Value.Date Then
+                If dateTimePicker1.Value.Date < dateTimePicker5.Value.Date Then
                     TabControl1.SelectTab(12)
                     Dim ans As DialogResult = _
                      MessageBox.Show("《审计报告日期》应大于或等于《审计区间截止日期》.", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -600,7 +600,7 @@ Partial Public Class frm_Form5
                 End If
             End If
             If dateTimePicker7.Checked And dateTimePicker1.Checked Then
-                If dateTimePicker1.Value.Date > dateTimePicker7.Value.Date Then
+                If dateTimePicker1.Value.Date < dateTimePicker7.Value.Date Then
                     TabControl1.SelectTab(12)
                     Dim ans As DialogResult = _
                      MessageBox.Show("《审计报告日期》应大于或等于《审计区间起始日期》.", TongYong.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
