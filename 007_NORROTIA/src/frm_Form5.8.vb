@@ -165,7 +165,7 @@ Partial Public Class frm_Form5
         End If
         ' Column f20 holds either the flag 1 or a date. For 1 the picker is only ticked and keeps
         ' its current Value. Any other content is read as a date and the picker is left unticked.
-        If ("" & rows(0).Item(getValueByName("f20"))) = 1 Then
+        If ("" & rows(0).Item(getValueByName("f20"))) = "1" Then
             dtp.Checked = True
             dtp.Tag = "" & rows(0).Item(getValueByName("f8"))
         Else
@@ -195,9 +195,9 @@ Partial Public Class frm_Form5
         End If
         ' Any other f20 value, for example 0, leaves the box's state as it was. The Tag is still
         ' overwritten below.
-        If ("" & rows(0).Item(getValueByName("f20"))) = 1 Then
+        If ("" & rows(0).Item(getValueByName("f20"))) = "1" Then
             chk.Checked = True
-        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = 2 Then
+        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = "2" Then
             chk.Checked = False
         End If
 
@@ -220,9 +220,9 @@ Partial Public Class frm_Form5
         If rows.Length <= 0 Then
             Return
         End If
-        If ("" & rows(0).Item(getValueByName("f20"))) = 1 Then
+        If ("" & rows(0).Item(getValueByName("f20"))) = "1" Then
             chk.Checked = True
-        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = 2 Then
+        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = "2" Then
             chk.Checked = False
         End If
 
@@ -246,9 +246,9 @@ Partial Public Class frm_Form5
         End If
         ' Checking one RadioButton in a container clears its siblings, so only the selected button
         ' is set here. Any other f20 value leaves the current selection unchanged.
-        If ("" & rows(0).Item(getValueByName("f20"))) = 1 Then
+        If ("" & rows(0).Item(getValueByName("f20"))) = "1" Then
             rdbFirst.Checked = True
-        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = 2 Then
+        ElseIf ("" & rows(0).Item(getValueByName("f20"))) = "2" Then
             rdbSecond.Checked = True
         End If
 
