@@ -92,16 +92,17 @@ Partial Class frm_Form5_NewOrUpdate
         '
         'ColumnHeader2
         '
-        Me.ColumnHeader2.Text = "نوع التقرير"
+        Me.ColumnHeader2.Text = "الهيكل راس المال"
         Me.ColumnHeader2.Width = 148
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "عرض البيانات"
+        Me.ColumnHeader3.Text = "نوع التقرير"
         Me.ColumnHeader3.Width = 155
         '
         'ID
         '
+        Me.ID.Text = "عرض البيانات"
         Me.ID.Width = 63
         '
         'GradientPanel1
