@@ -100,10 +100,11 @@ Public Class frm_Form5_NewOrUpdate
         ElseIf (e.KeyCode = System.Windows.Forms.Keys.Enter) Then
             ' Enter opens the selected record the same way a double-click or the edit button does.
             mysplash = New frm_wait
+            Dim enterWait As frm_wait = mysplash
             mysplash.Show()
             Application.DoEvents()
             LoadData()
-            mysplash.Dispose()
+            enterWait.Dispose()
             Application.DoEvents()
         End If
     End Sub
