@@ -62,7 +62,8 @@ Partial Public Class frm_Form8
             p_frm_wait.Dispose()
 
         Catch ex As Exception
-
+            If p_frm_wait IsNot Nothing Then p_frm_wait.Dispose()
+            MessageBox.Show(ex.Message, Cls_G.GL_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -335,7 +336,7 @@ Partial Public Class frm_Form8
     ''' <summary>
     ''' Only a Yes answer proceeds; No and Cancel both do nothing. The row is the one last clicked
     ''' in DataGridView3, and column 10 holds its key. Any exception, such as a header click leaving
-    ''' the index at -1 or a DBNull key, ends the handler without a message.
+    ''' the index at -1 or a DBNull key, ends the handler with an error message.
     ''' </summary>
     Private Sub BtnDelRow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Name7And17_Delete.Click
 
@@ -366,7 +367,7 @@ Partial Public Class frm_Form8
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Cls_G.GL_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
@@ -422,7 +423,7 @@ Partial Public Class frm_Form8
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Cls_G.GL_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
