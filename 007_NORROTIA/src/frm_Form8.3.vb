@@ -227,10 +227,9 @@ Partial Public Class frm_Form8
     ''' </summary>
     Private Sub LoadTownCell(ByVal DistrictName As String)
 
-        ' And does not short-circuit, so the row lookup runs even when the first test fails.
-        ' gn_CurrentRow must therefore always be a valid row index. The If(...) turns whether the
-        ' cell value is Nothing into 1 or 0 for comparison with a ConstTable value.
-        If gn_CurrentRow > ConstTable.GetInt(120872) And If(dgDesign.Rows(gn_CurrentRow).Cells(ConstTable.GetInt(120876)).Value Is Nothing, 1, 0) = ConstTable.GetInt(120880) Then
+        ' AndAlso short-circuits, so the row lookup runs only when the first test passes. The If(...)
+        ' turns whether the cell value is Nothing into 1 or 0 for comparison with a ConstTable value.
+        If gn_CurrentRow > ConstTable.GetInt(120872) AndAlso If(dgDesign.Rows(gn_CurrentRow).Cells(ConstTable.GetInt(120876)).Value Is Nothing, 1, 0) = ConstTable.GetInt(120880) Then
             Dim cmbstatecolumn As DataGridViewComboBoxCell = CType(dgDesign.Rows(gn_CurrentRow).Cells(ConstTable.GetInt(120884)), DataGridViewComboBoxCell)
             ' The cell is emptied before the filter runs, so a district with no matching rows
             ' leaves an empty choice list.
