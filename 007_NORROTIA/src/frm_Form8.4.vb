@@ -149,11 +149,11 @@ Partial Public Class frm_Form8
             End If
             ' This test sees the option set just above: when the start date was checked, the
             ' current financial year is chosen; otherwise, for example after the end date was
-            ' checked for a fixed duration, the start date is checked here.
+            ' checked for a fixed duration, the end date stays checked.
             If rbDurationStartDate_1.Checked Then
                 rbDateStartCurrentFY_1.Checked = True
             Else
-                rbDurationStartDate_1.Checked = True
+                rbDurationEndDate_1.Checked = True
             End If
 
         End If
