@@ -326,7 +326,14 @@ Partial Public Class frm_Form8
         End If
         ' The vehicle count is converted to an integer here; its presence was already enforced in
         ' the vehicle chain above.
-        Dim i As Integer = CInt(NzValeur(Txt_NbRoulant.Text.Trim, "0"))
+        Dim i As Integer
+        If Not Integer.TryParse(CStr(NzValeur(Txt_NbRoulant.Text.Trim, "0")), i) Then
+            tbCtrlCESEC.SelectTab(TAB_Compl_Yiel)
+            MessageBox.Show("Nombre de roulants incorrect", Titre2, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Txt_NbRoulant.Text = ""
+            Txt_NbRoulant.Focus()
+            Return VI
+        End If
         ' The allowed count follows from the two yes/no answers: both "no" allows only 0, both
         ' "yes" allows only 2, and exactly one "yes" allows only 1. Any failure here blanks the
         ' count so it must be typed again.
@@ -378,10 +385,10 @@ Partial Public Class frm_Form8
         If DtpDateDebutActivite.Checked Then
             mDateNum2 = Convert.ToInt32(DateToNumber(DtpDateDebutActivite.Value))
         End If
-        ' The end-before-start test runs only when a start date is checked, and uses a strict
+        ' The end-before-start test runs only when both start and end dates are checked, and uses a strict
         ' comparison, so equal start and end dates pass. A failure unchecks the end date rather
         ' than the start date.
-        If DtpDateDebutActivite.Checked AndAlso mDateNum1 < mDateNum2 Then
+        If DtpDateDebutActivite.Checked AndAlso DtpDateFinActivite.Checked AndAlso mDateNum1 < mDateNum2 Then
             tbCtrlCESEC.SelectTab(TAB_Compl_Yiel)
             Dim result As DialogResult
             result = MessageBox.Show("La date de fin doit être postérieure à la date de début", Titre2, MessageBoxButtons.OK, MessageBoxIcon.Warning)
