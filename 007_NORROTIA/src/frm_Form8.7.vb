@@ -45,6 +45,7 @@ Partial Public Class frm_Form8
     ''' </summary>
     Private Sub LoadGridBang2() Handles co_kc_1_2_2_1_5_g.TextChanged, __n690ba5b8a42559f61d848e99.TextChanged
         dg2.Rows.Clear()
+        If mData Is Nothing Then Exit Sub
         Dim rowIndex As Integer = A.j.re(122236)
         If mData.Tables(A.k.sj(372804)) IsNot Nothing Then
             If mData.Tables(A.k.sj(372804)).Rows.Count > A.j.re(122240) Then
