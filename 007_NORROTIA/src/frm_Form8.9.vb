@@ -391,7 +391,7 @@ Partial Class frm_Form8
             txtSerialNumber.Enabled = True
             rbDebentureNo.Checked = True
             grpOption4.Enabled = False
-            rbOption5No.Checked = False
+            rbOption5No.Checked = True
             grpOption5.Enabled = False
 
             txtCmpltendate.Enabled = True
@@ -447,7 +447,7 @@ Partial Class frm_Form8
         Dim wtReport As frm_wait
 
         Dim pdftemplate As String = Application.StartupPath & "\Exceltemplate\Form5Template.pdf"
-        Dim Outputfile As String = Application.StartupPath & "\XmlFiles\Form5" & Date.Now.ToString("yyyyMMddhhmmss") & ".pdf"
+        Dim Outputfile As String = Application.StartupPath & "\XmlFiles\Form5" & Date.Now.ToString("yyyyMMddHHmmss") & ".pdf"
         Application.DoEvents()
         wtReport = New frm_wait()
         wtReport.Show()
@@ -501,27 +501,31 @@ Partial Class frm_Form8
     End Sub
     ''' <summary>
     ''' Copies the template into des through a PdfStamper, loads the XFA form data from the XML file
-    ''' at xmlpath and flattens the form. Any exception inside the Try is caught and ignored, so the
-    ''' caller carries on as if filling succeeded.
+    ''' at xmlpath, unflattened (flattening drops the XFA data). Any exception inside the Try is
+    ''' passed on to the caller after the output stream and the reader are closed.
     ''' </summary>
     Private Sub fillpdf(ByVal source As String, ByVal des As String, ByVal xmlpath As String)
         Dim pdfrdr As New iTextSharp.text.pdf.PdfReader(source)
 
         ' VERSION_1_7 is the character iTextSharp uses for the PDF 1.7 header version.
         Dim vers As Char = PdfWriter.VERSION_1_7
+        Dim fsOut As System.IO.FileStream = Nothing
         Try
 
             ' The final True opens the stamper in append mode, so changes are written as an
             ' incremental update after the template's original bytes.
-            Dim frmStamper As New iTextSharp.text.pdf.PdfStamper(pdfrdr, New System.IO.FileStream(des, IO.FileMode.Create), vers, True)
+            fsOut = New System.IO.FileStream(des, IO.FileMode.Create)
+            Dim frmStamper As New iTextSharp.text.pdf.PdfStamper(pdfrdr, fsOut, vers, True)
             Dim form As AcroFields = frmStamper.AcroFields
             Dim xfa As XfaForm = form.Xfa
             ' FillXfaForm reads the XML file and places it in the form's XFA data.
             xfa.FillXfaForm(xmlpath)
-            frmStamper.FormFlattening = True
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+            frmStamper.FormFlattening = False
             frmStamper.Close()
+        Finally
+            If fsOut IsNot Nothing Then fsOut.Close()
             pdfrdr.Close()
-        Catch ex As Exception
         End Try
 
     End Sub
