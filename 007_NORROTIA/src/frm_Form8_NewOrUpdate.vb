@@ -190,12 +190,12 @@ Public Class frm_Form8_NewOrUpdate
             End If
         ElseIf e.KeyCode = Keys.Enter Then
             ' OpenData then shows its own wait window on top of this one.
-            wfrmWait = New frm_wait
-            wfrmWait.Show()
+            Dim enterWait As frm_wait = New frm_wait
+            enterWait.Show()
             System.Windows.Forms.Application.DoEvents()
 
             OpenData()
-            wfrmWait.Dispose()
+            enterWait.Dispose()
             System.Windows.Forms.Application.DoEvents()
 
         End If
