@@ -59,15 +59,18 @@ Partial Public Class frm_FormGNL2
     ''' </summary>
     Private Sub Load_Data()
         _Frm = New frm_wait
-        _Frm.Show()
-        Application.DoEvents()
-        getMasterdata()
-        buildComboName()
-        buildComboNameOfAuditor()
-        CmbNameOfSubsidiariesSelectedIndexChanged()
-        _Frm.Hide()
-        _Frm.Dispose()
-        Application.DoEvents()
+        Try
+            _Frm.Show()
+            Application.DoEvents()
+            getMasterdata()
+            buildComboName()
+            buildComboNameOfAuditor()
+            CmbNameOfSubsidiariesSelectedIndexChanged()
+        Finally
+            _Frm.Hide()
+            _Frm.Dispose()
+            Application.DoEvents()
+        End Try
     End Sub
 #Region "Initial Data"
     Private Sub getMasterdata()
@@ -92,7 +95,7 @@ Partial Public Class frm_FormGNL2
                     ' The row's LANGUAGE value is used as an LNID key into the language table.
                     ' When no language record matches, the result is an empty string, and that row
                     ' still counts as Thai.
-                    tmp_lang = get_FullName(CInt(get_nvl(dr("LANGUAGE"))))
+                    tmp_lang = If(CStr(get_nvl(dr("LANGUAGE"))).Trim = "", "", get_FullName(CInt(get_nvl(dr("LANGUAGE")))))
                     ' Comparison is on the trimmed, lower-cased language name, so "Thai " or
                     ' "THAILAND" also match.
                     If tmp_lang.Trim.ToLower = "" Or tmp_lang.Trim.ToLower = "thai" Or tmp_lang.Trim.ToLower = "THAI" Or tmp_lang.Trim.ToLower = "thailand" Or _
