@@ -77,6 +77,10 @@ Public Class frm_FormGNL3
     ''' lookups GetDigiSignBy and GetCertBy.
     ''' </summary>
     Private dsMasterdata As New DataSet
+    ''' <summary>
+    ''' Single tooltip reused by lvw_KMPCharged_MouseClick and disposed with the form.
+    ''' </summary>
+    Private kmpToolTip As New ToolTip()
 
 
     ''' <summary>
@@ -860,7 +864,9 @@ Public Class frm_FormGNL3
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139748)).Text = A.ea.vxv(row_array(cnt)(A.k.sj(399490)), A.k.sj(244065))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139752)).Text = A.ea.vxv(row_array(cnt)(A.k.sj(399521)), A.k.sj(244065))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139756)).Text = A.dv.vpb(A.ea.vxv(row_array(cnt)(A.k.sj(399558)), A.k.sj(220912)))
+                                Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139756)).Tag = A.ea.vxv(row_array(cnt)(A.k.sj(399558)), A.k.sj(220912))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139760)).Text = A.dv.vpg(A.ea.vxv(row_array(cnt)(A.k.sj(399591)), A.k.sj(220912)))
+                                Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139760)).Tag = A.ea.vxv(row_array(cnt)(A.k.sj(399591)), A.k.sj(220912))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139764)).Text = A.ea.vxv(row_array(cnt)(A.k.sj(399628)), A.k.sj(244065))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139768)).Text = A.ea.vxv(row_array(cnt)(A.k.sj(399657)), A.k.sj(244065))
                                 Me.lvw_KMPCharged.Items(DtlID).SubItems(A.j.re(139772)).Text = A.ea.vxv(row_array(cnt)(A.k.sj(399686)), A.k.sj(244065))
@@ -1023,14 +1029,18 @@ Public Class frm_FormGNL3
             End If
 
             If (Me.lvw_KMPCharged.SelectedItems(A.j.re(139936)).Checked) Then
-                Dim toolTip = New ToolTip()
+                Dim toolTip = kmpToolTip
                 toolTip.Show(A.k.sj(399841), Me.lvw_KMPCharged, A.j.re(139940))
             Else
-                Dim toolTip = New ToolTip()
+                Dim toolTip = kmpToolTip
                 toolTip.Show(A.k.sj(399908), Me.lvw_KMPCharged, A.j.re(139944))
             End If
 
         End If
+    End Sub
+
+    Private Sub frm_FormGNL3_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
+        kmpToolTip.Dispose()
     End Sub
 
     ''' <summary>
@@ -1089,8 +1099,7 @@ Public Class frm_FormGNL3
 
     ''' <summary>
     ''' Shows the wait dialog and runs the upload call with fixed arguments. On success it closes
-    ''' the dialog and reports it. Any exception is swallowed, and in that case the wait dialog is
-    ''' left undisposed.
+    ''' the dialog and reports it. Any exception disposes the wait dialog and shows its message.
     ''' </summary>
     Private Sub btn_UplTemp_Click(sender As System.Object, e As System.EventArgs) Handles btn_UplTemp.Click
         Try
@@ -1104,6 +1113,8 @@ Public Class frm_FormGNL3
             Application.DoEvents()
             frm.Dispose()
         Catch ex As Exception
+            If (Not frm Is Nothing) Then frm.Dispose()
+            MessageBox.Show(ex.Message, A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
     End Sub
 
