@@ -398,7 +398,7 @@ Partial Class frm_FormGNL3_KMPDetails
         Me.txt_PresentAddrs_Fax.LeaveFocusColor = System.Drawing.Color.White
         Me.txt_PresentAddrs_Fax.LeaveForeColor = System.Drawing.Color.Black
         Me.txt_PresentAddrs_Fax.ListView = Nothing
-        Me.txt_PresentAddrs_Fax.Location = New System.Drawing.Point(161, 287)
+        Me.txt_PresentAddrs_Fax.Location = New System.Drawing.Point(161, 375)
         Me.txt_PresentAddrs_Fax.MandatoryColor = System.Drawing.Color.LightGoldenrodYellow
         Me.txt_PresentAddrs_Fax.MandatoryField = False
         Me.txt_PresentAddrs_Fax.Max = CType(0, Long)
