@@ -258,8 +258,8 @@ Public Class frm_FormGNL3_KMPDetails
     Private Sub UpdateData()
         ' Both branches write the same columns. For a new entry, a disabled combo (address copied
         ' from the director record) gets its Tag by looking up the code from the displayed name,
-        ' and the record id is stored too. For an edited entry, a disabled combo gets an empty Tag
-        ' and the id column is not touched.
+        ' and the record id is stored too. For an edited entry, a disabled combo gets its Tag the
+        ' same way and the id column is not touched.
         If isKMPEdited = False Then
             If rdb_Acceptance.Checked = True Then
                 ' Yes/No answers are stored as CONST_YES/CONST_NO text, and ReEditdata compares
@@ -340,14 +340,14 @@ Public Class frm_FormGNL3_KMPDetails
                 frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_STTE).Tag = cmb_PresentAddrs_State.ItemData(cmb_PresentAddrs_State.SelectedIndex)
             Else
                 ' For an edited entry whose address came from the director record, the state code
-                ' Tag is left empty.
-                frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_STTE).Tag = ""
+                ' is looked up from the trimmed name.
+                frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_STTE).Tag = GetStateCode(CStr(CheckNull(cmb_PresentAddrs_State.Text.Trim, "")))
             End If
             frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_CNTRY).Text = cmb_PresentAddrs_Country.Text
             If cmb_PresentAddrs_Country.Enabled = True Then
                 frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_CNTRY).Tag = cmb_PresentAddrs_Country.ItemData(cmb_PresentAddrs_Country.SelectedIndex)
             Else
-                frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_CNTRY).Tag = ""
+                frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_CNTRY).Tag = GetCountryCode(CStr(CheckNull(cmb_PresentAddrs_Country.Text.Trim, "")))
             End If
             frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_TELEPHONENO).Text = txt_PresentAddrs_Phn.Text
             frmFormGNL3.ListView1.Items(int_RecNo).SubItems(clsFRMGNL333_FAXNO).Text = txt_PresentAddrs_Fax.Text
