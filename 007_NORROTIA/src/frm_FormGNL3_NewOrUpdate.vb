@@ -127,7 +127,7 @@ Public Class frm_FormGNL3_NewOrUpdate
             GlobalVariableCs.frm_formGNL3 = New frm_FormGNL3()
             ' Val returns zero for text that does not start with a number, so CInt never fails
             ' here.
-            GlobalVariableCs.frm_formGNL3.Sendoption(FIELD_ID, CInt(Val(Me.lvw_FormGNL3_2_Data.SelectedItems(NUM_ZERO).SubItems(2).Text)))
+            GlobalVariableCs.frm_formGNL3.Sendoption(FIELD_ID, CInt(Val(Me.lvw_FormGNL3_2_Data.SelectedItems(NUM_ZERO).SubItems(3).Text)))
             GlobalVariableCs.frm_formGNL3.MdiParent = GlobalVariableCs.WinForm
             ' This list form is closed before the editor is shown; the editor lives on in
             ' GlobalVariableCs under the MDI parent.
@@ -183,7 +183,7 @@ Public Class frm_FormGNL3_NewOrUpdate
     Private Sub lvw_FormGNL3_ShowHelper_Prest_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_FormGNL3_2_Data.KeyDown
         If e.KeyCode = Keys.Delete Then
             If Me.lvw_FormGNL3_2_Data.SelectedItems.Count > NUM_ZERO Then
-                Dim cellValue As Integer = CInt(CUtilHelper.CheckDBNull(Me.lvw_FormGNL3_2_Data.SelectedItems(NUM_ZERO).SubItems(2).Text, "Integer"))
+                Dim cellValue As Integer = CInt(CUtilHelper.CheckDBNull(Me.lvw_FormGNL3_2_Data.SelectedItems(NUM_ZERO).SubItems(3).Text, "Integer"))
                 ' A value of zero or below, for example from an empty cell, skips the prompt and
                 ' deletes nothing.
                 If cellValue > NUM_ZERO Then
