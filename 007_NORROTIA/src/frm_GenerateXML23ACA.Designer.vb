@@ -110,7 +110,7 @@ Partial Class frm_GenerateXML23ACA
         'btn_viewitc_code
         '
         Me.btn_viewitc_code.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_viewitc_code.Location = New System.Drawing.Point(1223, 3)
+        Me.btn_viewitc_code.Location = New System.Drawing.Point(720, 5)
         Me.btn_viewitc_code.Name = "btn_viewitc_code"
         Me.btn_viewitc_code.Size = New System.Drawing.Size(153, 25)
         Me.btn_viewitc_code.TabIndex = 199
