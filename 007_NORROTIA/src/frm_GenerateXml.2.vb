@@ -393,11 +393,12 @@ Partial Public Class frm_GenerateXml
     ''' </summary>
     Private Sub SaveComboData(ByVal lbl As System.Windows.Forms.Label, ByVal cmb As WebControl.WebCombo)
         MyGeneralInfo_BLL.Data_GeneralInfo.ID = CInt(ReturnField(cmb.Tag))
-        ' If SelectedIndex is -1 or past the end of ItemData, the exception is swallowed and the
-        ' Data assignment is skipped, but the entry is still saved.
+        ' If SelectedIndex is -1 or past the end of ItemData, the exception is caught and the
+        ' entry is not saved.
         Try
             MyGeneralInfo_BLL.Data_GeneralInfo.Data = cmb.ItemData(cmb.SelectedIndex)
         Catch ex As Exception
+            Exit Sub
         End Try
         MyGeneralInfo_BLL.Data_GeneralInfo.Fyear = fyear
         MyGeneralInfo_BLL.Data_GeneralInfo.Elementname = lbl.Tag
