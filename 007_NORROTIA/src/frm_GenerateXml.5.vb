@@ -326,7 +326,7 @@ Partial Public Class frm_GenerateXml
     'Permittable Key
     Private Sub txtCompanyBrandName_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCompanyBrandName.KeyPress
         ' Both branches apply the same rule: only characters 65–122 pass, e.g. 'A' (65) and 'z'
-        ' (122) are accepted while '9' (57) is swallowed, along with control keys such as
+        ' (122) are accepted while '9' (57) is swallowed, along with control keys other than
         ' Backspace; the range also admits the six symbols between 'Z' and 'a'.
         If txtCompanyBrandName.Text.Trim.Length = 0 Then
             If Asc(e.KeyChar) > 64 And Asc(e.KeyChar) < 123 Then
@@ -344,6 +344,9 @@ Partial Public Class frm_GenerateXml
         ' Space (32) already falls outside the range, so this just restates that it is blocked.
         If Asc(e.KeyChar) = 32 Then
             e.Handled = True
+        End If
+        If Asc(e.KeyChar) = 8 Then
+            e.Handled = False
         End If
     End Sub
     Private Sub rdo_listedYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_listedYes.CheckedChanged
