@@ -113,9 +113,9 @@ Partial Public Class frm_GenerateXml
     Private Sub txt_Quotes_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Quotes.ValueChanged
         If Not ETlist Then
             Dim I As Integer
-            ' The loop is bounded by the dgv_Quotes row count but writes dgv_Constitution rows at
-            ' the same indices, so the constitution grid needs at least as many rows.
-            For I = 0 To dgv_Quotes.Rows.Count - 1
+            ' The loop is bounded by the smaller of the dgv_Quotes and dgv_Constitution row counts
+            ' and writes dgv_Constitution rows at the same indices.
+            For I = 0 To Math.Min(dgv_Quotes.Rows.Count, dgv_Constitution.Rows.Count) - 1
                 dgv_Constitution.Rows(I).Cells(5).Value = txt_Quotes.Value
             Next
         End If
