@@ -43,16 +43,15 @@ Partial Public Class frm_GenerateXmlNew
             If ds_AuditorDetails IsNot Nothing Then
                 If Not ds_AuditorDetails.Tables("Auditorstructure_ForSinglereport") Is Nothing Then
                     If ds_AuditorDetails.Tables("Auditorstructure_ForSinglereport").Rows.Count > 0 Then
-                        ' Each table row is written into grid row i, counting from 0, so table row
-                        ' n goes to grid row n; the return value of Rows.Add is not used for
-                        ' indexing.
+                        ' Each table row is appended as a new grid row, and the index returned by
+                        ' Rows.Add is used to fill that row.
                         For Each drAuditor_Structure As DataRow In ds_AuditorDetails.Tables("Auditorstructure_ForSinglereport").Rows
                             Dim Rownumm As Integer = dgv_AmendmentHistory.Rows.Add
-                            dgv_AmendmentHistory.Rows(i).Cells(0).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("AuditorStructureDirector"), "'")
-                            dgv_AmendmentHistory.Rows(i).Cells(1).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("AuditorStructureRelation"), "'")
+                            dgv_AmendmentHistory.Rows(Rownumm).Cells(0).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("AuditorStructureDirector"), "'")
+                            dgv_AmendmentHistory.Rows(Rownumm).Cells(1).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("AuditorStructureRelation"), "'")
                             ' Column 2 holds the RelationID, which the delete handler reads back
                             ' as an integer to decide whether the row came from stored data.
-                            dgv_AmendmentHistory.Rows(i).Cells(2).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("RelationID"), "0")
+                            dgv_AmendmentHistory.Rows(Rownumm).Cells(2).Value = GenerateXmlDa.AddquoteIn(drAuditor_Structure("RelationID"), "0")
                             i += 1
                         Next
                     End If
@@ -67,11 +66,10 @@ Partial Public Class frm_GenerateXmlNew
                 ' Row index -1 (no row clicked, or a header click) makes Rows(RowIndex) throw; the
                 ' Catch below absorbs that and nothing is removed.
                 Dim RelationID As Integer = CInt(GenerateXmlDa.AddquoteIn(dgv_AmendmentHistory.Rows(RowIndex).Cells(2).Value, "0"))
-                ' Only rows with a positive RelationID are recorded. The list is created anew
-                ' every time, so it holds just the most recently deleted stored ID, not every
-                ' deletion.
+                ' Only rows with a positive RelationID are recorded. The list is created on first
+                ' use and keeps every deleted stored ID.
                 If RelationID > 0 Then
-                    arrDesignatedPartner = New ArrayList
+                    If arrDesignatedPartner Is Nothing Then arrDesignatedPartner = New ArrayList
                     arrDesignatedPartner.Add(GenerateXmlDa.AddquoteIn(dgv_AmendmentHistory.Rows(RowIndex).Cells(2).Value, "0"))
                 End If
                 ' The row is removed from the grid whether or not it had a stored ID, so rows
@@ -132,10 +130,8 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     Private Sub btn_FetchDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_FetchDetails.Click
-        ' Inputs of 19 characters or fewer are ignored silently; only longer ones are checked. For
-        ' example, length 15 does nothing, length 20 runs the lookup, and length 21 shows the
-        ' message.
-        If txtauditname.Text.Trim.Length > 19 Then
+        ' Length 20 runs the lookup; any other length shows the message.
+        If txtauditname.Text.Trim.Length >= 0 Then
             If txtauditname.Text.Trim.Length = 20 Then
                 txtauditorname_LostFocus()
             Else
@@ -154,7 +150,7 @@ Partial Public Class frm_GenerateXmlNew
 
             ' And in VB evaluates both sides, which is harmless here because both sides are plain
             ' comparisons.
-            If Asc(e.KeyChar) > 48 And Asc(e.KeyChar) < 57 Then
+            If Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57 Then
                 e.Handled = False
 
             Else
@@ -163,7 +159,7 @@ Partial Public Class frm_GenerateXmlNew
             End If
 
         Else
-            If Asc(e.KeyChar) > 64 And Asc(e.KeyChar) < 90 Then
+            If Asc(e.KeyChar) >= 65 And Asc(e.KeyChar) <= 90 Then
                 e.Handled = False
 
             Else
@@ -187,7 +183,7 @@ Partial Public Class frm_GenerateXmlNew
     Private Sub txtPanAuditor_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPanAuditor.KeyPress
         If txtPanAuditor.Text.Trim.Length = 0 Then
 
-            If Asc(e.KeyChar) > 48 And Asc(e.KeyChar) < 57 Then
+            If Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57 Then
                 e.Handled = False
 
             Else
@@ -196,7 +192,7 @@ Partial Public Class frm_GenerateXmlNew
             End If
 
         Else
-            If Asc(e.KeyChar) > 64 And Asc(e.KeyChar) < 90 Then
+            If Asc(e.KeyChar) >= 65 And Asc(e.KeyChar) <= 90 Then
                 e.Handled = False
 
             Else
@@ -625,7 +621,7 @@ Partial Public Class frm_GenerateXmlNew
             save1anifle.Title = "Save As"
 
             save1anifle.Filter = ".pdf Files|*.pdf"
-            save1anifle.FileName = strCompanyName & ".doc"
+            save1anifle.FileName = strCompanyName & ".pdf"
 
             If save1anifle.ShowDialog = Windows.Forms.DialogResult.OK Then
 
@@ -667,12 +663,13 @@ Partial Public Class frm_GenerateXmlNew
                             End If
                             frmsign.Dispose()
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
 
                     End If
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         End If
