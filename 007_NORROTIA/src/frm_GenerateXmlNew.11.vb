@@ -87,8 +87,10 @@ Partial Public Class frm_GenerateXmlNew
                 Dim DRes As DialogResult = MessageBox.Show("Process completed.")
             End If
             Application.DoEvents()
-            wait.Dispose()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            If wait IsNot Nothing Then wait.Dispose()
         End Try
     End Sub
 
