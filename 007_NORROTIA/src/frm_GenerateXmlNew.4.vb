@@ -343,7 +343,7 @@ Partial Public Class frm_GenerateXmlNew
     ''' <summary>
     ''' The combo's Tag is the record ID and the label's Tag the element name. If reading ItemData
     ''' at SelectedIndex throws, for example with no selection (-1), the exception is swallowed and
-    ''' Data is left holding whatever Data_GeneralInfo already had. All fields are assigned before
+    ''' nothing is saved. All fields are assigned before
     ''' AddGeneralInfo is called.
     ''' </summary>
     Private Sub SaveSingleGeneralInfo(ByVal SenderLabel As Label, ByVal SenderCombo As WebControl.WebCombo)
@@ -351,6 +351,7 @@ Partial Public Class frm_GenerateXmlNew
         Try
             ClsObjGI.Data_GeneralInfo.Data = SenderCombo.ItemData(SenderCombo.SelectedIndex)
         Catch ex As Exception
+            Exit Sub
 
         End Try
 
@@ -368,6 +369,7 @@ Partial Public Class frm_GenerateXmlNew
         Try
             ClsObjGI.Data_GeneralInfo.Data = SenderCombo.ItemData1(SenderCombo.SelectedIndex - 1)
         Catch ex As Exception
+            Exit Sub
 
         End Try
 
@@ -384,6 +386,7 @@ Partial Public Class frm_GenerateXmlNew
         Try
             ClsObjGI.Data_GeneralInfo.Data = SenderCombo.ItemData(SenderCombo.SelectedIndex)
         Catch ex As Exception
+            Exit Sub
 
         End Try
         ClsObjGI.Data_GeneralInfo.Fyear = Me.Fyear
