@@ -243,7 +243,7 @@ Partial Public Class frm_GenerateXmlNew
     End Sub
 
     ''' <summary>
-    ''' dsList counterpart of ShowDatRadioButton5. An unmatched value sets Checked on both buttons,
+    ''' dsList counterpart of ShowDatRadioButton5. An unmatched value clears Checked on both buttons,
     ''' and rad1's Tag is always obj.int.THREE.
     ''' </summary>
     Private Sub ShowDatRadioButton8(ByVal lbl As Label, ByVal rad1 As RadioButton, ByVal rad2 As RadioButton)
@@ -256,8 +256,8 @@ Partial Public Class frm_GenerateXmlNew
                     ElseIf IsNull(selRow(obj.int.ZERO).Item(obj.str.FIELD_DEDAULTVALUE), obj.str.DEFAULT_VALUE) = obj.int.ELEVEN Then
                         rad2.Checked = obj.int.ONE
                     Else
-                        rad1.Checked = obj.int.ONE
-                        rad2.Checked = obj.int.ONE
+                        rad1.Checked = obj.int.ZERO
+                        rad2.Checked = obj.int.ZERO
                     End If
                     rad1.Tag = obj.int.THREE
                 End If
