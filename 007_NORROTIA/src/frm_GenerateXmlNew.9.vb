@@ -50,10 +50,14 @@ Partial Public Class frm_GenerateXmlNew
     ''' </summary>
     Dim onvaluesexist_ds As DataSet
     ''' <summary>
-    ''' Stays Nothing until check_auditor is ticked; it then holds the Ids of the audit-report rows
+    ''' Is Nothing while check_auditor is unticked; when ticked it holds the Ids of the audit-report rows
     ''' cleared from the grid, which populate_Audreport_auditor writes back with FlagN1 = 0.
     ''' </summary>
     Dim index_list As ArrayList
+    ''' <summary>
+    ''' Cell values of the audit-report rows cleared by check_auditor, put back when it is unticked.
+    ''' </summary>
+    Dim cleared_rows As ArrayList
 
 
     Private Sub populate_form6_index()
@@ -121,16 +125,17 @@ Partial Public Class frm_GenerateXmlNew
 
         Next
 
-        ' For Each over index_list needs the list to exist; it is created only when check_auditor
-        ' is ticked, and a Nothing list throws here.
+        ' index_list exists only while check_auditor is ticked; otherwise no rows are flagged.
         Dim idtodelete As Integer
-        For Each idtodelete In index_list
-            ' Only Id and FlagN1 change, so the remark text from the last grid row written is
-            ' still set on data_audreport for these calls.
-            GeneralInfo_BLL_group.data_audreport.Id = idtodelete
-            GeneralInfo_BLL_group.data_audreport.FlagN1 = 0
-            GeneralInfo_BLL_group.Audreport()
-        Next
+        If Not index_list Is Nothing Then
+            For Each idtodelete In index_list
+                ' Only Id and FlagN1 change, so the remark text from the last grid row written is
+                ' still set on data_audreport for these calls.
+                GeneralInfo_BLL_group.data_audreport.Id = idtodelete
+                GeneralInfo_BLL_group.data_audreport.FlagN1 = 0
+                GeneralInfo_BLL_group.Audreport()
+            Next
+        End If
 
     End Sub
 
@@ -506,7 +511,16 @@ Partial Public Class frm_GenerateXmlNew
         Dim dgr As DataGridViewRow
         If check_auditor.Checked = True Then
             index_list = New ArrayList
+            cleared_rows = New ArrayList
             For Each dgr In datagrid_Audreport.Rows
+                If Not dgr.IsNewRow Then
+                    Dim vals(dgr.Cells.Count - 1) As Object
+                    Dim c As Integer
+                    For c = 0 To dgr.Cells.Count - 1
+                        vals(c) = dgr.Cells(c).Value
+                    Next
+                    cleared_rows.Add(vals)
+                End If
                 ' Only rows with a saved Id above 0 are remembered for FlagN1 = 0 updates; new
                 ' rows are simply dropped.
                 If myGlobal.nvl(dgr.Cells(0).Value, "0") > 0 Then
@@ -516,8 +530,16 @@ Partial Public Class frm_GenerateXmlNew
             datagrid_Audreport.Rows.Clear()
             datagrid_Audreport.Enabled = False
         Else
-            ' Unticking re-enables the grid, but the cleared rows are not restored and index_list
-            ' keeps its Ids.
+            ' Unticking re-enables the grid, puts the cleared rows back and empties the list of
+            ' Ids to flag.
+            If Not cleared_rows Is Nothing Then
+                Dim restored As Object
+                For Each restored In cleared_rows
+                    datagrid_Audreport.Rows.Add(CType(restored, Object()))
+                Next
+                cleared_rows = Nothing
+            End If
+            index_list = Nothing
             datagrid_Audreport.Enabled = True
         End If
     End Sub
