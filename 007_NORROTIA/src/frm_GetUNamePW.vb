@@ -45,7 +45,7 @@ Public Class frm_GetUNamePW
             End If
         End If
         If cmb_Comany.Items.Count = JIndex.None Then
-            cmb_Comany.SelectedIndex = JIndex.First
+            cmb_Comany.SelectedIndex = JIndex.NotSet
         ElseIf prm_comOpt > JIndex.First Then
             If Not DataCompLoginDS Is Nothing Then
                 If DataCompLoginDS.Tables(Table_Company_Master) IsNot Nothing Then
@@ -111,7 +111,7 @@ Public Class frm_GetUNamePW
                 Dim dtrrowuser() As DataRow = DataCompLoginDS.Tables(Table_Login_Detail).Select(Login_Details.UserId & "=" & puf.DecryptText(cmb_Comany.ItemData.Item(cmb_Comany.SelectedIndex), NCRYPTWORD))
                 If dtrrowuser.Length > JIndex.None Then
                     For Each dtrrowu As DataRow In dtrrowuser
-                        If txt_UserName.Text.Trim = puf.DecryptText(dtrrowuser(JIndex.None).Item(Login_Details.Account_Name), NCRYPTWORD).ToString.Trim() And txt_Password.Text.Trim = puf.DecryptText(dtrrowuser(JIndex.None).Item(Login_Details.PWD), NCRYPTWORD).ToString.Trim() Then
+                        If txt_UserName.Text.Trim = puf.DecryptText(dtrrowu.Item(Login_Details.Account_Name), NCRYPTWORD).ToString.Trim() And txt_Password.Text.Trim = puf.DecryptText(dtrrowu.Item(Login_Details.PWD), NCRYPTWORD).ToString.Trim() Then
                             FillCompanyInfo(CInt(puf.DecryptText(cmb_Comany.ItemData1.Item(cmb_Comany.SelectedIndex), NCRYPTWORD)))
                             Checkuser = True
                         End If
@@ -171,7 +171,7 @@ Public Class frm_GetUNamePW
         With xmlstring.Append("<?xml version=""1.0""?>")
             xmlstring.Append(vbCrLf & "<ProfileGroup>" & vbCrLf & "<CompanyId>" & plf.Ent_Comp_Id & "</CompanyId>")
         End With
-        With xmlstring.Append(vbCrLf & "<CompanyName>" & puf.DecryptText(plf.Ent_Database_Name) & "</CompanyName>")
+        With xmlstring.Append(vbCrLf & "<CompanyName>" & plf.Ent_Database_Name & "</CompanyName>")
             xmlstring.Append(vbCrLf & "</ProfileGroup>")
         End With
         If System.IO.File.Exists(Application.StartupPath & ClientConfig) Then
