@@ -245,6 +245,8 @@ Public Class frm_GroupMaster
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Form_ClearEvent()
+        Me.btnSave.Text = "&Save"
+        mGroupId = 0
 
     End Sub
 
@@ -281,9 +283,9 @@ Public Class frm_GroupMaster
         ' offending field.
         Dim RetVal As Boolean = True
 
-        ' The name is not trimmed here, so a name of only spaces passes; SaveData and UpdateData
+        ' The name is trimmed here, so a name of only spaces fails; SaveData and UpdateData
         ' then save it trimmed.
-        If String.IsNullOrEmpty(txt_GroupName.Text) Then
+        If String.IsNullOrEmpty(txt_GroupName.Text.Trim) Then
 
             RetVal = False
             Dim Ans As System.Windows.Forms.DialogResult = MessageBox.Show("Please Fill the Group Name ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
