@@ -239,7 +239,7 @@ Public Class frm_ImportExitCase
     End Sub
 
     ''' <summary>
-    ''' The stored parameter values are deleted only when more than one row exists. AddToXml runs
+    ''' The stored parameter values are deleted whenever any row exists. AddToXml runs
     ''' whether or not the delete ran.
     ''' </summary>
     Private Sub DeleteData()
@@ -248,7 +248,7 @@ Public Class frm_ImportExitCase
         ds_PR16a = bllFinparam.GetData(formtype, GblFcYear, Chakra_year_Id)
         If Not ds_PR16a Is Nothing Then
             If Not ds_PR16a.Tables("M_XBRL_Parameter_Values") Is Nothing Then
-                If ds_PR16a.Tables("M_XBRL_Parameter_Values").Rows.Count > 1 Then
+                If ds_PR16a.Tables("M_XBRL_Parameter_Values").Rows.Count > 0 Then
                     bllFinparam.deleteGetData(formtype, GblFcYear, Chakra_year_Id)
                 End If
             End If
@@ -338,7 +338,7 @@ Public Class frm_ImportExitCase
                         ElseIf GetXmlData(CheckNull(dRow("Datacontext"))).ToUpper.Trim = "ISSUED" Then
                             obllFinParameter.Data_FinancialParameter.Data = 3
                         Else
-                            bllGeneralInfo.Data_GeneralInfo.Data = 1
+                            obllFinParameter.Data_FinancialParameter.Data = 1
                         End If
                     Else
                         ' Val reads leading digits only: "1234.50" gives 1234.5, "1,234" gives 1,
