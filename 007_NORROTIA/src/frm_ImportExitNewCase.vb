@@ -1129,7 +1129,7 @@ Public Class frm_ImportExitNewCase
 						ElseIf GetdataXMl(xbrlsharedClass.clsXBRL.GetString(dr("ElementName"))).ToUpper().Trim() = "NO" Then
 							Obj.Data_FinParameter.Amount = 2
 						Else
-							GenInfoBll.Data_GeneralInfo.Data = 0
+							Obj.Data_FinParameter.Amount = 0
 						End If
 					Else
 						Obj.Data_FinParameter.Amount = Val(GetdataXMl(dr("ElementName").ToString()))
