@@ -110,8 +110,7 @@ Public Class frm_LedgerFolio
     ''' </summary>
     Dim dsTransferflag As DataSet
     ''' <summary>
-    ''' Applicant id of the first ledger row listed; btn_GenerateCertificate_Click passes it for
-    ''' every certificate it prints.
+    ''' Applicant id of the first ledger row listed.
     ''' </summary>
     Dim ApplicantMasterID As Integer
     ''' <summary>
@@ -486,10 +485,10 @@ Public Class frm_LedgerFolio
                     If drFolio.Length > 0 Then
                         Dim dr As DataRow
                         For Each dr In drFolio
-                            ' Applicants already in the map are skipped. The value comes from
-                            ' GetFolioNo, which also clears the grid.
+                            ' Applicants already in the map are skipped. The value is the folio
+                            ' number of this category's ledger row.
                             If Not objOwnedSharecapital.Contains(CheckNull(dr(CompanyApplicantUniquenumber), StringType)) Then
-                                objOwnedSharecapital.Add(GetApplicantUniqueNo(CInt(CheckNull(dr(ApplicantMasterIdFieldName), IntegerType))), GetFolioNo(CInt(CheckNull(dr(ApplicantMasterIdFieldName), IntegerType))))
+                                objOwnedSharecapital.Add(GetApplicantUniqueNo(CInt(CheckNull(dr(ApplicantMasterIdFieldName), IntegerType))), CStr(CheckNull(dr(FolioNoFieldName), StringType)))
                             End If
                         Next
                     End If
@@ -630,6 +629,10 @@ Public Class frm_LedgerFolio
                                         intIncrement = 0
                                     End If
                                     strCertificNo = IncrementNo(strMaxCertificNo, intIncrement)
+                                    If strDistinctFrom Is Nothing OrElse strCertificNo Is Nothing Then
+                                        MessageBox.Show(FolioSettingNotFoundMsg, MsgBxCaptn, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                        Exit Sub
+                                    End If
                                     intIncrement = 0
                                     ' Folio choice, in order: the applicant's folio already
                                     ' recorded for this category; otherwise one past the ledger's
@@ -774,16 +777,16 @@ Public Class frm_LedgerFolio
                                     blnSaved = obj_ShareSLFolioBLL.Insert(exErrorMsg, objGUserList.CompanyFinYearID)
                                     If blnSaved Then
                                         LedgerFolioId = CInt(exErrorMsg.InsertedId)
+                                        ' The applicant-folio row is written after the ledger insert
+                                        ' because it stores the ledger id returned by that insert.
+                                        obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ShareLedgerFolioId = LedgerFolioId
+                                        obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ApplicantMasterId = ApplId
+                                        obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.AuthcapmastId = AuthId
+                                        obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ShrfolioNo = FolioNo
+                                        obj_Applicant_MBP1BLLsFolio.AddApplcantFolio_AddParent()
+                                        obj_Applicant_MBP1BLLsFolio.AddApplcantFolio_AddParentToList()
+                                        blnApplSaved = obj_Applicant_MBP1BLLsFolio.Insert(exErrorMsg1, objGUserList.CompanyFinYearID)
                                     End If
-                                    ' The applicant-folio row is written after the ledger insert
-                                    ' because it stores the ledger id returned by that insert.
-                                    obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ShareLedgerFolioId = LedgerFolioId
-                                    obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ApplicantMasterId = ApplId
-                                    obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.AuthcapmastId = AuthId
-                                    obj_Applicant_MBP1BLLsFolio.DataApplcantFolio.ShrfolioNo = FolioNo
-                                    obj_Applicant_MBP1BLLsFolio.AddApplcantFolio_AddParent()
-                                    obj_Applicant_MBP1BLLsFolio.AddApplcantFolio_AddParentToList()
-                                    blnApplSaved = obj_Applicant_MBP1BLLsFolio.Insert(exErrorMsg1, objGUserList.CompanyFinYearID)
                                     ' Per-allotment values are reset so nothing carries into the
                                     ' next allotment row.
                                     ShareallotID = 0
@@ -824,7 +827,7 @@ Public Class frm_LedgerFolio
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, MsgBxCaptn, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
     ''' <summary>
@@ -1251,7 +1254,7 @@ Public Class frm_LedgerFolio
             If (Not SLFdetail.Tables(Table_ApplicantMas) Is Nothing) Then
                 If SLFdetail.Tables(Table_ApplicantMas).Rows.Count > 0 Then
                     Dim dt As DataTable = SLFdetail.Tables(Table_ApplicantMas)
-                    Dim SHRowList() As DataRow = dt.Select(ApplicantNameQuery & prmApplicantName & ApplicantUniqueNoQuery & prmUniqueNo & QuoteChar)
+                    Dim SHRowList() As DataRow = dt.Select(ApplicantNameQuery & Strings.Replace(prmApplicantName, "'", "''") & ApplicantUniqueNoQuery & prmUniqueNo & QuoteChar)
                     If SHRowList.Length > 0 Then
                         intId = CInt(CheckNull(SHRowList(0)(IdFieldName), IntegerType))
                     End If
@@ -1312,7 +1315,7 @@ Public Class frm_LedgerFolio
         Dim SelectedRow As DataGridViewRow
         For Each SelectedRow In grd_LedgerFolio.Rows
             If SelectedRow.Cells(GvColNo1).Value = True Then
-                strReportFile = objPrint.ReplaceRptInFrm(CertificateModuleName, CertificateModuleName, AuthCapitalMasID, decDate, ApplicantMasterID, CInt(SelectedRow.Cells(GvColNo6).Value), strFileName, CInt(SelectedRow.Cells(GvColNo5).Value), CInt(SelectedRow.Cells(GvColNo8).Value))
+                strReportFile = objPrint.ReplaceRptInFrm(CertificateModuleName, CertificateModuleName, AuthCapitalMasID, decDate, CInt(SelectedRow.Cells(GvColNo7).Tag), CInt(SelectedRow.Cells(GvColNo6).Value), strFileName, CInt(SelectedRow.Cells(GvColNo5).Value), CInt(SelectedRow.Cells(GvColNo8).Value))
             End If
         Next
         objPrint = Nothing
@@ -1378,7 +1381,7 @@ Public Class frm_LedgerFolio
                         End If
                         frmSign.Dispose()
                     Catch exSign As Exception
-
+                        MessageBox.Show(exSign.Message, MsgBxCaptn, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     End Try
                 Catch ex As Exception
 
@@ -1449,9 +1452,9 @@ Public Class frm_LedgerFolio
 
     'Transfer print
     Private Sub btn_trans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_trans.Click
-        ' Transfer-form print. The report object is built from the right-clicked row Slno. Ticked
-        ' rows are then checked for transfer data, and ReplaceRptInFrm, which takes only module
-        ' names here, produces the document from what prtpra was built with.
+        ' Transfer-form print. The report object is first built from the right-clicked row Slno,
+        ' then rebuilt from each ticked row that has transfer data, and ReplaceRptInFrm, which
+        ' takes only module names here, produces the document from what prtpra was built with.
         Dim prtpra As Cls_trsnferMGT1
         Dim strReportFile As String = ""
         ' With the combo on its placeholder, the category id is 0.
@@ -1469,6 +1472,7 @@ Public Class frm_LedgerFolio
                 ObjTrnasShareBLL = Nothing
                 ' A ticked row with no transfer data shows a warning instead of a report.
                 If ldtrnfoliodata.Tables(TransferTableName).Rows.Count > 0 Then
+                    prtpra = New Cls_trsnferMGT1(intCategoryId, CInt(SelectedRow.Cells(GvColNo6).Tag), CInt(SelectedRow.Cells(GvColNo6).Value), CInt(SelectedRow.Cells(GvColNo5).Value), CInt(SelectedRow.Cells(GvColNo8).Value), GetApplicantName(CInt(SelectedRow.Cells(GvColNo7).Tag)))
                     strReportFile = prtpra.ReplaceRptInFrm(Shartrsnfermodulename2, Shartrsnfermodulename2)
                 Else
                     Dim dr1 As DialogResult
