@@ -166,7 +166,7 @@ Public Class frm_LogIN
                     Dim row As DataRow
                     For Each row In dr
                         If txt_UserName.Text.Trim = RL(row("USERCODE"), "").ToString().Trim And txt_Password.Text.Trim = RL(row("PASSWORD"), "").ToString().Trim Then
-                            AddInfo(CInt(RL(cmb_Comany.ItemData1(cmb_Comany.SelectedIndex), "0")))
+                            AddInfo(CInt(RL(cmb_Comany.ItemData(cmb_Comany.SelectedIndex), "0")))
                             blnSuccess = True
                         End If
                     Next
@@ -204,7 +204,7 @@ Public Class frm_LogIN
             valid = False
             Dim y As DialogResult
             y = MessageBox.Show("Please select Company", RL_msgBox_Cation, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            cmb_Comany.SelectedIndex = Nothing
+            cmb_Comany.SelectedIndex = -1
             Dim d As Boolean = cmb_Comany.Focus()
         End If
 
