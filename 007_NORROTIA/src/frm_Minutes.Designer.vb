@@ -224,7 +224,7 @@ Partial Class frm_Minutes
         '
         Me.dtp_minutedate.Checked = False
         Me.dtp_minutedate.Format = System.Windows.Forms.DateTimePickerFormat.Short
-        Me.dtp_minutedate.Location = New System.Drawing.Point(452, 13)
+        Me.dtp_minutedate.Location = New System.Drawing.Point(452, 41)
         Me.dtp_minutedate.Name = "dtp_minutedate"
         Me.dtp_minutedate.ShowCheckBox = True
         Me.dtp_minutedate.Size = New System.Drawing.Size(98, 20)
