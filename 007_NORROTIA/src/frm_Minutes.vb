@@ -108,9 +108,9 @@ Public Class frm_Minutes
     End Function
 
     ''' <summary>
-    ''' Each row gives the name as item text, then sub-items 1 to 5: creator, date, FlagN1,
-    ''' description and a resolved type name. Other handlers read sub-item 3 as the template id, so
-    ''' its position must not change.
+    ''' Each row gives the name as item text, then sub-items 1 to 5: description (TempDesc), date,
+    ''' record id, template id (TempTypeN) and a resolved type name. Other handlers read sub-item 3
+    ''' as the record id, so its position must not change.
     ''' </summary>
     Private Sub Fill_Listview()
         Dim item_text As ListViewItem
@@ -132,7 +132,7 @@ Public Class frm_Minutes
                         ' GetDateToNumber). A null becomes "0" before CLng, so a missing date
                         ' still converts.
                         subitem_text = item_text.SubItems.Add(CODEC1.GetNumberToDate(CLng(CODEC1.ConvertNull(dr(CONST_COLUMN_TEMP_FLAGN2), "0"))))
-                        subitem_text = item_text.SubItems.Add(CODEC1.ConvertNull(dr(CONST_COLUMN_TEMP_FLAGN1)))
+                        subitem_text = item_text.SubItems.Add(CODEC1.ConvertNull(dr(CONST_COLUMN_TEMP_ID)))
                         item_text.SubItems.Add(CODEC1.ConvertNull(dr(CONST_COLUMN_TEMP_DESC)))
                         ' Val reads the leading number of the description column, so "3 items"
                         ' gives 3 and non-numeric text gives 0. A 0 matches no template, so the
@@ -169,7 +169,7 @@ Public Class frm_Minutes
         ' ID 0 inserts a new minute; a loaded id updates that record.
         _WordBll.Data_TemplateMas.ID = m_templateIndex
 
-        _WordBll.Data_TemplateMas.TemplateName = Me.txt_Name.Text
+        _WordBll.Data_TemplateMas.TemplateName = Me.txt_Name.Text.Trim
         _WordBll.Data_TemplateMas.FlagN1 = EnumTypeOfTemplate.enum_LW1
         _WordBll.Data_TemplateMas.TempTypeN = CInt(Me.cmb_Temptype.ItemData.Item(Me.cmb_Temptype.SelectedIndex))
         _WordBll.Data_TemplateMas.TempDesc = Me.txt_Description.Text
@@ -410,7 +410,7 @@ Public Class frm_Minutes
 
     ''' <summary>
     ''' Reads the fields back from the sub-item positions set by Fill_Listview: 3 becomes the edit
-    ''' id, 1 the description, 2 the date text and 4 the type. It then switches the form to Update
+    ''' id, 1 the description, 2 the date text and 5 the type. It then switches the form to Update
     ''' mode.
     ''' </summary>
     Private Sub _LoadEntryData()
@@ -419,7 +419,7 @@ Public Class frm_Minutes
             Me.txt_Name.Text = Me.lvw_templist.SelectedItems(0).SubItems(0).Text
             Me.txt_Description.Text = Me.lvw_templist.SelectedItems(0).SubItems(1).Text
             Me.dtp_minutedate.Text = Me.lvw_templist.SelectedItems(0).SubItems(2).Text
-            Me.cmb_Temptype.Text = GetTemplateType(CInt(Val(Me.lvw_templist.SelectedItems(0).SubItems(4).Text)))
+            Me.cmb_Temptype.Text = Me.lvw_templist.SelectedItems(0).SubItems(5).Text
             Me.btn_Save.Text = "Update"
             ' Locked because an update never re-copies template nodes, so changing the type would
             ' have no effect.
