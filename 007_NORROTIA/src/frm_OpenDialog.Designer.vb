@@ -54,13 +54,13 @@ Partial Class frm_OpenDialog
         '
         Me.txt_Path.Location = New System.Drawing.Point(108, 56)
         Me.txt_Path.Name = "txt_Path"
-        Me.txt_Path.Size = New System.Drawing.Size(339, 23)
+        Me.txt_Path.Size = New System.Drawing.Size(306, 23)
         Me.txt_Path.TabIndex = 3
         '
         'btn_Browse
         '
         Me.btn_Browse.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_Browse.Location = New System.Drawing.Point(453, 57)
+        Me.btn_Browse.Location = New System.Drawing.Point(420, 56)
         Me.btn_Browse.Name = "btn_Browse"
         Me.btn_Browse.Size = New System.Drawing.Size(25, 25)
         Me.btn_Browse.TabIndex = 4
