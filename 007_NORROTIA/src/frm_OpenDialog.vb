@@ -71,6 +71,7 @@ Public Class frm_OpenDialog
             Dim objCertInfo As New W23ACEntity.CertificateInfo
             Dim CheckChain As Boolean = ParseCertificate(x509, txt_Pwd.Text, objCertInfo)
             x509 = Nothing
+            store.Close()
             store = Nothing
             Dim objToken As New W23ACBLL.Token_BLL
             objEx = BrasatiaException.BrasatiaException.getNewObject
@@ -88,6 +89,7 @@ Public Class frm_OpenDialog
             txt_Pwd.Text = ""
             txt_Path.Focus()
         End Try
+        If store IsNot Nothing Then store.Close()
         store = Nothing
     End Sub
     ''' <summary>
@@ -104,7 +106,11 @@ Public Class frm_OpenDialog
         ' Find Common Name (CN)
         StartIndex = x.IndexOf("CN=") + 3
         EndIndex = x.IndexOf(",", StartIndex)
-        end1 = EndIndex - StartIndex
+        If EndIndex >= 0 Then
+            end1 = EndIndex - StartIndex
+        Else
+            end1 = x.Length - StartIndex
+        End If
         objCerInfo.IssuerName = EncriptDecript.Encrypt(x.Substring(StartIndex, end1))
         StartIndex = x.IndexOf("O=") + 2
         EndIndex = x.IndexOf(",", StartIndex)
@@ -122,7 +128,11 @@ Public Class frm_OpenDialog
         x = y.Name()
         StartIndex = x.IndexOf("O=") + 2
         EndIndex = x.IndexOf(",", StartIndex)
-        end1 = EndIndex - StartIndex
+        If EndIndex >= 0 Then
+            end1 = EndIndex - StartIndex
+        Else
+            end1 = x.Length - StartIndex
+        End If
         objCerInfo.Name = EncriptDecript.Encrypt(x.Substring(StartIndex, end1))
         ' FindEmail receives the already encrypted IssuerName and decrypts it before comparing.
         objCerInfo.email = EncriptDecript.Encrypt(FindEmail(objCerInfo.IssuerName, certificate))
@@ -137,7 +147,7 @@ Public Class frm_OpenDialog
     End Function
     ''' <summary>
     ''' Returns an empty string unless the decrypted issuer name matches the single listed value. In
-    ''' that case it reads the subject's "E=" entry up to the next comma.
+    ''' that case it reads the subject's "E=" entry up to the next comma, or to the end when it is last.
     ''' </summary>
     Private Function FindEmail(ByVal Issuer As String, ByVal cert1 As X509Certificate2) As String
         FindEmail = ""
@@ -152,7 +162,11 @@ Public Class frm_OpenDialog
                 str = name1.Name
                 StartIndex = str.IndexOf("E=") + 2
                 EndIndex = str.IndexOf(",", StartIndex)
-                end1 = EndIndex - StartIndex
+                If EndIndex >= 0 Then
+                    end1 = EndIndex - StartIndex
+                Else
+                    end1 = str.Length - StartIndex
+                End If
                 FindEmail = str.Substring(StartIndex, end1)
         End Select
 
