@@ -40,7 +40,7 @@ Public Class frm_Panelleft
     Dim ds_ResolutionData As DataSet
     Dim TemplateType As Integer
     ''' <summary>
-    ''' Target for reselection. LoadTreeAddItem fills it with the largest OrderId in ChildData, and
+    ''' Target for reselection. LoadTreeAddItem fills it with the largest ID in ChildData, and
     ''' both node builders compare it with each row's ID. The matching node is kept in
     ''' selectednode1.
     ''' </summary>
@@ -118,9 +118,9 @@ Public Class frm_Panelleft
                 If ds_templateData.Tables("Data").Rows.Count > 0 Then
 
                     ' Compute returns DBNull on an empty ChildData, and NullToDefault turns that
-                    ' into 0. For example, OrderIds 1, 2 and 5 give 5, which the builders then
+                    ' into 0. For example, IDs 1, 2 and 5 give 5, which the builders then
                     ' compare with row IDs.
-                    selnodetopos = CInt(NullToDefault(ds_templateData.Tables("ChildData").Compute("max(OrderId)", ""), "0"))
+                    selnodetopos = CInt(NullToDefault(ds_templateData.Tables("ChildData").Compute("max(ID)", ""), "0"))
 
                     TreeNode1 = New TreeNode
                     Dim tmpnode = New cls_TempNodeMap(NodeItemType.TemplateName, 0, 0, 0)
@@ -456,8 +456,8 @@ Public Class frm_Panelleft
 
     ''' <summary>
     ''' Runs while SelectedNode is still the node being left, so the open Word content is saved into
-    ''' that node's stored data before the selection moves. DocumentName, ResolutionName and
-    ''' ChunksName nodes are skipped. e.Cancel is never set, so the selection always proceeds.
+    ''' that node's stored data before the selection moves. DocumentName, ResolutionName,
+    ''' TemplateName and TagName nodes are skipped. e.Cancel is never set, so the selection always proceeds.
     ''' </summary>
     Private Sub trv_temp_BeforeSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles trv_temp.BeforeSelect
         If treeProcessing = False Then
@@ -465,7 +465,7 @@ Public Class frm_Panelleft
             Dim activeNode As TreeNode = trv_temp.SelectedNode
             If activeNode IsNot Nothing Then
                 Dim CurrnetTempNodeMap As cls_TempNodeMap = activeNode.Tag
-                If CurrnetTempNodeMap.NodeType = NodeItemType.DocumentName Or CurrnetTempNodeMap.NodeType = NodeItemType.ResolutionName Or CurrnetTempNodeMap.NodeType = NodeItemType.ChunksName Then
+                If CurrnetTempNodeMap.NodeType = NodeItemType.DocumentName Or CurrnetTempNodeMap.NodeType = NodeItemType.ResolutionName Or CurrnetTempNodeMap.NodeType = NodeItemType.TemplateName Or CurrnetTempNodeMap.NodeType = NodeItemType.TagName Then
                     treeProcessing = False
                     Exit Sub
                 End If
@@ -511,6 +511,14 @@ Public Class frm_Panelleft
                             ' The outcome is not shown to the user here. SaveNodeData reports it
                             ' instead.
                             Dim blnStatus As Boolean = oBll.InsertNodeTagData(errobj)
+                            Try
+                                IO.File.Delete(filePath_Backup)
+                            Catch ex As Exception
+                            End Try
+                            Try
+                                IO.File.Delete(saveFilePathResolution)
+                            Catch ex As Exception
+                            End Try
 
                         End If
                     End If
@@ -533,7 +541,7 @@ Public Class frm_Panelleft
             Dim activeNode As TreeNode = trv_temp.SelectedNode
             If activeNode IsNot Nothing Then
                 Dim CurrnetTempNodeMap As cls_TempNodeMap = activeNode.Tag
-                If CurrnetTempNodeMap.NodeType = NodeItemType.DocumentName Or CurrnetTempNodeMap.NodeType = NodeItemType.ResolutionName Or CurrnetTempNodeMap.NodeType = NodeItemType.ChunksName Then
+                If CurrnetTempNodeMap.NodeType = NodeItemType.DocumentName Or CurrnetTempNodeMap.NodeType = NodeItemType.ResolutionName Or CurrnetTempNodeMap.NodeType = NodeItemType.TemplateName Or CurrnetTempNodeMap.NodeType = NodeItemType.TagName Then
                     treeProcessing = False
                     Exit Sub
                 End If
@@ -646,12 +654,14 @@ Public Class frm_Panelleft
         End If
     End Sub
     ''' <summary>
+    ''' The root is selected first, so the open node's document is saved before the drag.
     ''' DoDragDrop blocks until the drop ends. Keeping the guard up during the drag stops DragOver's
     ''' selection changes from saving or loading documents. Afterwards the document is cleared and
     ''' the root selected, still under the guard.
     ''' </summary>
     Private Sub trv_temp_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles trv_temp.ItemDrag
         If treeProcessing = False Then
+            trv_temp.SelectedNode = trv_temp.Nodes(0)
             treeProcessing = True
             Dim result As DragDropEffects = DoDragDrop(e.Item, DragDropEffects.Move)
             If Not wrd_Document Is Nothing Then wrd_Document.ClearWordDocument()
@@ -682,20 +692,20 @@ Public Class frm_Panelleft
         Dim targetTreeView As TreeView = CType(sender, TreeView)
         Dim targetPoint As Point = CType(sender, TreeView).PointToClient(New Point(e.X, e.Y))
         Dim targetNodeUnderMouse As TreeNode = targetTreeView.GetNodeAt(targetPoint)
-        ' The ancestor check runs only when the hovered node differs from the current selection. A
-        ' Nothing hover, over empty space, clears the selection and allows Move.
+        ' The selection moves only when the hovered node differs from it, and the ancestor check
+        ' runs on every event. A Nothing hover, over empty space, clears the selection and allows Move.
         If Not targetNodeUnderMouse Is targetTreeView.SelectedNode Then
             targetTreeView.SelectedNode = targetNodeUnderMouse
-            Dim draggedNode As TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
-            Dim targetNode As TreeNode = targetNodeUnderMouse
-            Do Until targetNode Is Nothing
-                If targetNode Is draggedNode Then
-                    e.Effect = DragDropEffects.None
-                    Exit Sub
-                End If
-                targetNode = targetNode.Parent
-            Loop
         End If
+        Dim draggedNode As TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
+        Dim targetNode As TreeNode = targetNodeUnderMouse
+        Do Until targetNode Is Nothing
+            If targetNode Is draggedNode Then
+                e.Effect = DragDropEffects.None
+                Exit Sub
+            End If
+            targetNode = targetNode.Parent
+        Loop
         e.Effect = DragDropEffects.Move
     End Sub
     ''' <summary>
@@ -730,6 +740,7 @@ Public Class frm_Panelleft
                 If oBll.InsertTemplateNode(errobj) Then
                     LoadTree()
                 Else
+                    LoadTree()
                     Dim Dialog As DialogResult = System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
