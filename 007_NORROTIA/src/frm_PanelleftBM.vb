@@ -96,7 +96,7 @@ Public Class frm_PanelleftBM
     ''' </summary>
     Private selectedresolutions As Hashtable
     ''' <summary>
-    ''' Highest TND_ORDER in Temp_Node_Master, taken in LoadTreeaddres. AddChildNodeaddress compares
+    ''' Highest TND_ID in Temp_Node_Master, taken in LoadTreeaddres. AddChildNodeaddress compares
     ''' each child's TND_ID with it to pick the node to select.
     ''' </summary>
     Private checkblankordernumber As Integer
@@ -106,6 +106,10 @@ Public Class frm_PanelleftBM
     ''' earlier build.
     ''' </summary>
     Private newroderfornewresolution As TreeNode
+    ''' <summary>
+    ''' Set by ReplaceTag when it has opened its target file in the host.
+    ''' </summary>
+    Private ReplaceTagOpened As Boolean
 
     ''' <summary>
     ''' The parameters are stored first and the three datasets are loaded before either tag table is
@@ -301,7 +305,7 @@ Public Class frm_PanelleftBM
 
     ''' <summary>
     ''' Structure-only rebuild used after a resolution is added; nothing is rendered.
-    ''' Compute("max(TND_ORDER)") needs Temp_Node_Master present with a non-null TND_ORDER,
+    ''' Compute("max(TND_ID)") needs Temp_Node_Master present with a non-null TND_ID,
     ''' otherwise the result is DBNull and CInt throws. Unlike the other two builders, this one runs
     ''' ExpandAll before the root is added to the view.
     ''' </summary>
@@ -320,7 +324,7 @@ Public Class frm_PanelleftBM
                 If ds_temp.Tables("tbl_temp").Rows.Count > 0 Then
 
                     ''''for new resolution 
-                    checkblankordernumber = CInt(ds_temp.Tables("Temp_Node_Master").Compute("max(TND_ORDER)", ""))
+                    checkblankordernumber = CInt(ds_temp.Tables("Temp_Node_Master").Compute("max(TND_ID)", ""))
                     ''''for new resolution
 
 
@@ -403,11 +407,13 @@ Public Class frm_PanelleftBM
                                     Catch ex As Exception
                                     End Try
                                     ' ReplaceTag copies the template to fpb, opens it in the host
-                                    ' and fills the tags. It swallows its own exceptions, so the
-                                    ' save below runs whatever happened there; if fpb was never
-                                    ' created, the Exists test skips storing.
+                                    ' and fills the tags. It swallows its own exceptions; the
+                                    ' save below runs only if ReplaceTag opened fpb in the host,
+                                    ' and if fpb was never created, the Exists test skips storing.
                                     ReplaceTag(nodemap.NodeId, fpb)
-                                    DocumentClass.Doc.SaveDocumentResolutionMaster(fpb)
+                                    If ReplaceTagOpened Then
+                                        DocumentClass.Doc.SaveDocumentResolutionMaster(fpb)
+                                    End If
                                     If System.IO.File.Exists(fpb) Then
                                         If System.IO.File.Exists(fpboi) Then
                                             fpboi = Application.StartupPath & "\" & Guid.NewGuid.ToString & ".doc"
@@ -424,6 +430,14 @@ Public Class frm_PanelleftBM
                                         ws_bll.AddNodeTagData()
                                         Dim rbl As Boolean = ws_bll.InsertNodeTagData(loadtreeobjError)
                                     End If
+                                    Try
+                                        System.IO.File.Delete(fpboi)
+                                    Catch ex As Exception
+                                    End Try
+                                    Try
+                                        System.IO.File.Delete(fpb)
+                                    Catch ex As Exception
+                                    End Try
                                 End If
                             End If
                         End If
@@ -561,7 +575,7 @@ Public Class frm_PanelleftBM
         End If
     End Sub
     ''' <summary>
-    ''' Example: if the highest TND_ORDER is 7, the child whose TND_ID is 7 becomes
+    ''' Example: if the highest TND_ID is 7, the child whose TND_ID is 7 becomes
     ''' newroderfornewresolution.
     ''' </summary>
     Private Sub AddChildNodeaddress(ByVal treeNode As TreeNode, ByVal ParentId As Integer)
@@ -618,6 +632,7 @@ Public Class frm_PanelleftBM
     ''' message.
     ''' </summary>
     Private Sub ReplaceTag(ByVal dno As Integer, ByVal fname As String)
+        ReplaceTagOpened = False
         If Not ds_temp Is Nothing Then
             If Not ds_temp.Tables("Temp_Node_Master") Is Nothing Then
                 Dim rowv() As DataRow = ds_temp.Tables("Temp_Node_Master").Select("TND_ID = " & dno)
@@ -631,6 +646,7 @@ Public Class frm_PanelleftBM
                             If GetDBStr(rowv(0)("TND_NAME")).Trim() = "DIRECTORS PRESENT" Then
                                 Dim dplist As Object = GetDirectorsPresent()
                                 DocumentClass.Doc.OpenDocument(fname)
+                                ReplaceTagOpened = True
                                 DocumentClass.Doc.ReplaceDocumentwithDP(dplist)
                                 Exit Sub
                             End If
@@ -641,12 +657,14 @@ Public Class frm_PanelleftBM
                                 If Not ds_data Is Nothing Then
                                     If Not ds_data.Tables("Other_Items") Is Nothing Then
                                         DocumentClass.Doc.OpenDocument(fname)
+                                        ReplaceTagOpened = True
                                         DocumentClass.Doc.ReplaceDocumentwithOI(ds_data.Tables("Other_Items"))
                                     End If
                                     Exit Sub
                                 End If
                             ElseIf ht_worddata.Count > 0 Then
                                 DocumentClass.Doc.OpenDocument(fname)
+                                ReplaceTagOpened = True
                                 DocumentClass.Doc.ReplaceDocumentwithBM(ht_worddata)
                             End If
                         Catch ex As Exception
@@ -786,7 +804,7 @@ Public Class frm_PanelleftBM
                         ' as is.
                         ht.Add("WIN_TAG_BM_DATE", convert_oneTotext(dtdate.Date.ToString("dd MMMM yyyy"), 3))
                     End If
-                    ht.Add("WIN_TAG_BM_DAY", GetDBStr(ds_data.Tables("BoardMeeting_Master").Rows(0)("BM_DAY").Trim()))
+                    ht.Add("WIN_TAG_BM_DAY", GetDBStr(ds_data.Tables("BoardMeeting_Master").Rows(0)("BM_DAY")).Trim())
                     If IsValidDate(ds_data.Tables("BoardMeeting_Master").Rows(0)("BM_NEXT_DATE")) Then
                         dtdate = CDate(UtilHelper.ConvertToDate(GetDBStr(ds_data.Tables("BoardMeeting_Master").Rows(0)("BM_NEXT_DATE"))))
                         ht.Add("WIN_TAG_NEXT_DATE", dtdate.Date.ToString("dd/MM/yyyy"))
@@ -1289,9 +1307,9 @@ Public Class frm_PanelleftBM
     End Sub
 
     ''' <summary>
-    ''' The last child is moved by minus 1; every other node is moved by minus 3 and the walk
+    ''' The last child is moved by minus 1; every other node is moved by minus 1 and the walk
     ''' continues to its next sibling. Example: following siblings with OrderIDs 5, 6 and 7 are
-    ''' queued with 2, 3 and 6. The recursion is as deep as the number of following siblings.
+    ''' queued with 4, 5 and 6. The recursion is as deep as the number of following siblings.
     ''' </summary>
     Private Sub fixsiblingnode(ByVal tnode As TreeNode)
         If Not tnode Is Nothing Then
@@ -1306,7 +1324,7 @@ Public Class frm_PanelleftBM
                             If Nodemap.NodeId = LastNodemap.NodeId Then
                                 FIX(Nodemap.NodeId, Nodemap.OrderID - 1)
                             Else
-                                FIX(Nodemap.NodeId, Nodemap.OrderID - 3)
+                                FIX(Nodemap.NodeId, Nodemap.OrderID - 1)
                                 fixsiblingnode(tnode.NextNode)
                             End If
                         End If
@@ -1370,6 +1388,8 @@ Public Class frm_PanelleftBM
                 If (tagnodemap.NodeType = NodeItemType.FOLDER And draggedNodemap.NodeType = NodeItemType.FOLDER) Or (tagnodemap.NodeType = NodeItemType.FOLDER And draggedNodemap.NodeType = NodeItemType.DOCUMENT) Or (tagnodemap.NodeType = NodeItemType.TITLE And draggedNodemap.NodeType = NodeItemType.FOLDER) Or (tagnodemap.NodeType = NodeItemType.TITLE And draggedNodemap.NodeType = NodeItemType.DOCUMENT) Then
                     ' The node is removed from the view before the store is updated. On success,
                     ' LoadTree replaces the whole tree anyway.
+                    Dim draggedParent As TreeNode = draggedNode.Parent
+                    Dim draggedIndex As Integer = draggedNode.Index
                     draggedNode.Remove()
                     loadtreeobjError = BrasatiaException.BrasatiaException.getNewObject()
                     ws_bll = New WordUtility_BLL
@@ -1379,6 +1399,11 @@ Public Class frm_PanelleftBM
                     If rl = True Then
                         LoadTree()
                     Else
+                        If draggedParent Is Nothing Then
+                            selectedTreeview.Nodes.Insert(draggedIndex, draggedNode)
+                        Else
+                            draggedParent.Nodes.Insert(draggedIndex, draggedNode)
+                        End If
                         Dim reloff As DialogResult = MessageBox.Show(loadtreeobjError.DatabaseError, MsgboxTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                     End If
 
@@ -1393,8 +1418,8 @@ Public Class frm_PanelleftBM
 
     ''' <summary>
     ''' The target and its later siblings are shifted: the last one by plus 1, every other one by
-    ''' plus 2. Example: a target with OrderID 3, followed by 4 and then a last sibling with 5, is
-    ''' queued as 5, 6 and 6.
+    ''' plus 1. Example: a target with OrderID 3, followed by 4 and then a last sibling with 5, is
+    ''' queued as 4, 5 and 6.
     ''' </summary>
     Private Sub fixsiblings(ByVal tnode As TreeNode)
         If Not tnode Is Nothing Then
@@ -1409,7 +1434,7 @@ Public Class frm_PanelleftBM
                             If Nodemap.NodeId = LastNodemap.NodeId Then
                                 FIX(Nodemap.NodeId, Nodemap.OrderID + 1)
                             Else
-                                FIX(Nodemap.NodeId, Nodemap.OrderID + 2)
+                                FIX(Nodemap.NodeId, Nodemap.OrderID + 1)
                                 fixsiblings(tnode.NextNode)
                             End If
                         End If
@@ -1851,7 +1876,7 @@ Public Class frm_PanelleftBM
     ''' <summary>
     ''' Renders any DOCUMENT node again, whatever its colour. Temp_Node_Data must exist but may be
     ''' empty. When it has a row, that row's TND_ID is set as ID; otherwise no ID is given. After
-    ''' storing, the node turns black and the preview is rebuilt.
+    ''' a successful store, the node turns black and the preview is rebuilt; otherwise the error is shown.
     ''' </summary>
     Private Sub RefreshResolutionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RefreshResolutionToolStripMenuItem.Click
         Dim tnode As TreeNode = Me.trv_temp.SelectedNode
@@ -1889,8 +1914,12 @@ Public Class frm_PanelleftBM
                                 ws_bll.Data_NodeTagData.TempNodeDataId = nodemap.NodeId
                                 ws_bll.AddNodeTagData()
                                 Dim rbl As Boolean = ws_bll.InsertNodeTagData(loadtreeobjError)
-                                tnode.ForeColor = Color.Black
-                                CheckAllSavedDocument()
+                                If rbl = True Then
+                                    tnode.ForeColor = Color.Black
+                                    CheckAllSavedDocument()
+                                Else
+                                    MessageBox.Show(loadtreeobjError.DatabaseError, MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                End If
                             End If
                         End If
                     End If
