@@ -53,7 +53,7 @@ Public Class frm_PanelleftMinut
     Private isLoadedForm As Boolean = False
     Private dts_Resolution As DataSet
     ''' <summary>
-    ''' Largest OrderID in the template node table, computed by LoadTreeaddres. The two-argument
+    ''' Largest node ID in the template node table, computed by LoadTreeaddres. The two-argument
     ''' createNode1 compares child node IDs against it.
     ''' </summary>
     Private iResAddress As Integer
@@ -142,10 +142,10 @@ Public Class frm_PanelleftMinut
         If oDs_TmpMas IsNot Nothing Then
             If oDs_TmpMas.Tables(WordUtility_BLL.DataThisTableinWord) IsNot Nothing Then
                 If oDs_TmpMas.Tables(WordUtility_BLL.DataThisTableinWord).Rows.Count > 0 Then
-                    ' Compute returns the largest OrderID in the whole node table. Example: rows
-                    ' with orders 1, 2 and 5 give 5. The two-argument createNode1 then matches
+                    ' Compute returns the largest node ID in the whole node table. Example: rows
+                    ' with IDs 1, 2 and 5 give 5. The two-argument createNode1 then matches
                     ' that value against child node IDs.
-                    iResAddress = CType(oDs_TmpMas.Tables(WordUtility_BLL.DataTemplateNode).Compute("max(" & WordUtility_BLL.DataTempNodeData_COl_OrderID & ")", ""), Int32)
+                    iResAddress = CType(oDs_TmpMas.Tables(WordUtility_BLL.DataTemplateNode).Compute("max(" & WordUtility_BLL.DataTempNodeData_COl_ID & ")", ""), Int32)
                     oParentTempNode = New TreeNode
                     Dim oNodeMap As New cls_TempNodeMap(0, 0, iFileTypeID, iTemplateMasID)
                     oParentTempNode.Name = CStr(oDs_TmpMas.Tables(WordUtility_BLL.DataThisTableinWord).Rows(0)(WordUtility_BLL.DataThisTableinWord_COl_Name))
@@ -344,6 +344,11 @@ Public Class frm_PanelleftMinut
                             ' this class uses that order.
                             oWord_BLL.AddNodeTagData()
                             Dim bln As Boolean = oWord_BLL.InsertNodeTagData(oExp)
+                            If bln = False Then
+                                Me.Cursor = Cursors.Default
+                                Dim dlgErr As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                Exit Sub
+                            End If
                         End If
                     End If
                     oDsData = Nothing
@@ -352,7 +357,8 @@ Public Class frm_PanelleftMinut
                 oCurrMap = Nothing
             End If
         End If
-        ' Restoring the panels and closing run even when nothing was saved. Any exception is
+        ' Restoring the panels and closing run even when nothing was saved, but not after a
+        ' failed write. Any exception is
         ' swallowed, so a failure leaves the layout as far as it got.
         Try
             If IDockContentCS.dockPnlutility.Visible = False Then
@@ -392,7 +398,7 @@ Public Class frm_PanelleftMinut
                     Dim tmpFileAddres As String = Application.StartupPath & "\" & Guid.NewGuid().ToString() & ".docx"
                     If oCurrMap IsNot Nothing Then
                         If oCurrMap.NodeType = NodeItemType.Tempate_Node_IsDescription Or oCurrMap.NodeType = NodeItemType.Tempate_Node_IsDescriptionresaddres Then
-                            isLoadedForm = True
+                            isLoadedForm = False
                             Exit Sub
                         End If
                         If oCurrMap.NodeType = NodeItemType.Tempate_Node_Data Then
@@ -543,7 +549,7 @@ Public Class frm_PanelleftMinut
             If currNode IsNot Nothing Then
                 Dim oCurrMap As cls_TempNodeMap = CType(currNode.Tag, cls_TempNodeMap)
                 If oCurrMap.NodeType = NodeItemType.Tempate_Node_IsDescription Or oCurrMap.NodeType = NodeItemType.Tempate_Node_IsDescriptionresaddres Then
-                    isLoadedForm = True
+                    isLoadedForm = False
                     Exit Sub
                 End If
                 Dim tmpFileAddres As String = Application.StartupPath & "\" & Guid.NewGuid().ToString() & ".docx"
@@ -595,7 +601,9 @@ Public Class frm_PanelleftMinut
                             oWord_BLL.Data_NodeTagData.TempNodeDataId = oCurrMap.NodeId
 
                             oWord_BLL.AddNodeTagData()
-                            oWord_BLL.InsertNodeTagData(oExp)
+                            If oWord_BLL.InsertNodeTagData(oExp) = False Then
+                                Dim dlgErr As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            End If
                         End If
                     End If
                     oDsData = Nothing
@@ -738,7 +746,7 @@ EndPreview:
     ''' OpenDocumentPreview.
     ''' </summary>
     Private Function LoadWordForMasterForPreview(ByVal dsData As DataSet, ByVal tmpFileAddres As String, ByVal oCurrMap As cls_TempNodeMap) As Boolean
-        Dim bln As Boolean
+        Dim bln As Boolean = True
         LoadWordForMaster(dsData, tmpFileAddres)
 
         ' A second GUID path, so the file just opened in the editor is not overwritten.
@@ -959,7 +967,7 @@ EndPreview:
                 Dim oMapDropToNode As cls_TempNodeMap = CType(oDropToNode.Tag, cls_TempNodeMap)
 
                 Dim oMapDropedNode As cls_TempNodeMap = CType(dNode.Tag, cls_TempNodeMap)
-                If ((oMapDropToNode Is Nothing) = True And (oMapDropedNode Is Nothing) = False) Then
+                If ((oMapDropToNode Is Nothing) = False And (oMapDropedNode Is Nothing) = False) Then
 
                     ' For these pairs of node kinds, the dragged node takes the target's OrderID,
                     ' and the target and the siblings after it each move up by one. A single
@@ -979,6 +987,7 @@ EndPreview:
                         If oWord_BLL.InsertTemplateNode(oExp) = True Then
                             LoadTree()
                         Else
+                            LoadTree()
                             Dim dlg As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
                     End If
@@ -1015,13 +1024,15 @@ EndPreview:
 
     End Sub
     ''' <summary>
-    ''' The whole drag runs inside DoDragDrop, which returns only when the drag ends. The guard is
+    ''' The root is selected first, so the open node's document is saved before the drag. The whole
+    ''' drag runs inside DoDragDrop, which returns only when the drag ends. The guard is
     ''' held the whole time, so the selections DragOver makes do not save or load documents.
     ''' Afterwards the editor is cleared and the root selected while still guarded, and only then is
     ''' the guard released.
     ''' </summary>
     Private Sub ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles trv_temp.ItemDrag
         If isLoadedForm = False Then
+            trv_temp.SelectedNode = trv_temp.Nodes(0)
             isLoadedForm = True
             Dim d As DragDropEffects = trv_temp.DoDragDrop(e.Item, DragDropEffects.All)
             If wordUtility IsNot Nothing Then
@@ -1060,21 +1071,21 @@ EndPreview:
 
             If tv.SelectedNode IsNot targetNode Then
                 tv.SelectedNode = targetNode
-                Dim dNode As TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
-                ' Walking up from the target toward the root refuses a drop onto the dragged node
-                ' or anything beneath it. Example: dragging a section over one of its own clauses
-                ' reaches the section one step up.
-                Do Until targetNode Is Nothing
-                    If targetNode Is dNode Then
-                        e.Effect = DragDropEffects.None
-                        Return
-                    End If
-                    ' Move up the tree until we find a common root between the 
-                    ' source and target nodes.
-                    targetNode = targetNode.Parent
-                Loop
             End If
-            e.Effect = DragDropEffects.None
+            Dim dNode As TreeNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
+            ' Walking up from the target toward the root refuses a drop onto the dragged node
+            ' or anything beneath it. Example: dragging a section over one of its own clauses
+            ' reaches the section one step up.
+            Do Until targetNode Is Nothing
+                If targetNode Is dNode Then
+                    e.Effect = DragDropEffects.None
+                    Return
+                End If
+                ' Move up the tree until we find a common root between the 
+                ' source and target nodes.
+                targetNode = targetNode.Parent
+            Loop
+            e.Effect = DragDropEffects.Move
         Else
             e.Effect = DragDropEffects.None
         End If
@@ -1130,8 +1141,8 @@ EndPreview:
                 savefiledialog1.Filter = "Pdf Files (*.pdf)|*.pdf"
                 savefiledialog1.FileName = trv_temp.Nodes(0).Name + ".pdf"
                 If savefiledialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                    ' Any export or signing exception is swallowed, so the user sees no message
-                    ' and no file is opened.
+                    ' Any export or signing exception is shown in a message box, and no file is
+                    ' opened.
                     Try
                         If chk_sign.Checked = False Then
                             Dim arg As Object
@@ -1181,7 +1192,7 @@ EndPreview:
                             wfrmpdf.Dispose()
                         End If
                     Catch ex As Exception
-
+                        Dim dlgErr As DialogResult = MessageBox.Show(ex.Message, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                 End If
 
