@@ -112,7 +112,7 @@ Public Class frm_Panelmain
     ''' <summary>
     ''' Raised by the mouse hook when a drag from a list ends over the document. It is handled by
     ''' ProcessdMouse_activate. The event is Shared, but the handler is declared with Handles Me, so
-    ''' each form instance receives it.
+    ''' each open form instance receives it; FormClosed removes the handler.
     ''' </summary>
     Public Delegate Sub MousekDownEventHandler()
     Public Shared Event MousekDown As MousekDownEventHandler
@@ -140,9 +140,9 @@ Public Class frm_Panelmain
     ''' </summary>
     Dim keyDownHandle As keyDownDelegate = New keyDownDelegate(AddressOf WndProcMouse_activate)
     ''' <summary>
-    ''' Last event data copied by the mouse hook. The hook writes it, and ProceddMousedown later
-    ''' reads pt from it on another thread. It therefore reflects the most recent event when the
-    ''' insert runs.
+    ''' Last event data copied by the mouse hook. The hook writes it, and ProcessdMouse_activate
+    ''' copies pt from it into dropPoint when a drop is raised, so the insert uses the drop
+    ''' position.
     ''' </summary>
     Dim MouseHookInfo As MouseHookStruct = New MouseHookStruct()
     ''' <summary>
@@ -199,10 +199,11 @@ Public Class frm_Panelmain
     End Function
 
     ''' <summary>
-    ''' When the panel closes, the main window's dock panel is put back to DockingWindow style if it
+    ''' When the panel closes, it stops handling MousekDown, and the main window's dock panel is put back to DockingWindow style if it
     ''' was changed. Any error is ignored.
     ''' </summary>
     Private Sub frm_Panelmain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler MousekDown, AddressOf ProcessdMouse_activate
         Try
 
             If frmMDIMain.dockpanel.DocumentStyle <> DocumentStyles.DockingWindow Then
@@ -219,22 +220,22 @@ Public Class frm_Panelmain
     End Sub
 
     ''' <summary>
-    ''' Runs the Word insertion on a new highest-priority thread, so the hook callback that raised
-    ''' the event returns without waiting for the Word work.
+    ''' Keeps the drop point and posts the Word insertion to the UI thread, so the hook callback
+    ''' that raised the event returns without waiting for the Word work.
     ''' </summary>
     Private Sub ProcessdMouse_activate() Handles Me.MousekDown
-        proceswork = New Threading.Thread(AddressOf ProceddMousedown)
-        proceswork.Priority = Threading.ThreadPriority.Highest
-        proceswork.Start()
+        dropPoint = MouseHookInfo.pt
+        BeginInvoke(New ProcessDelegate(Sub() ProceddMousedown(True)))
     End Sub
     Dim proceswork As Threading.Thread
+    Dim dropPoint As Point
     ''' <summary>
     ''' Inserts the dragged item at the mouse position. It takes the range under the point saved by
     ''' the hook and clears it. In template mode it then types PropSet.bookmarkdisp at the selection
     ''' and bookmarks the typed text under PropSet.bookmarkname plus a free numeric suffix. Finally
     ''' it resets the drag data and refocuses the editor. All errors are swallowed.
     ''' </summary>
-    Public Sub ProceddMousedown()
+    Public Sub ProceddMousedown(Optional ByVal atDrop As Boolean = False)
         Try
 
             Dim doc As Word.Document
@@ -244,9 +245,9 @@ Public Class frm_Panelmain
 
 
             Dim WordRng As Word.Range 'Word.Range
-            ' MouseHookInfo.pt comes from the hook event that raised MousekDown, so the range
+            ' dropPoint is copied from the hook event that raised MousekDown, so the range
             ' matches the drop position.
-            WordRng = doc.ActiveWindow.RangeFromPoint(MouseHookInfo.pt.x, MouseHookInfo.pt.y)
+            WordRng = doc.ActiveWindow.RangeFromPoint(dropPoint.x, dropPoint.y)
 
             ' Overtype is switched off for the deletion and switched back on afterwards, so the
             ' user's setting is unchanged.
@@ -260,7 +261,9 @@ Public Class frm_Panelmain
             End If
 
             Dim bookamarkname As String = ""
-            ' Only template modes type text and choose a bookmark name. In other modes
+            ' A drop types at the drop point; a call from the list types at the caret.
+            If atDrop Then WordRng.Select()
+            ' Only template modes choose a bookmark name. In other modes
             ' bookamarkname stays empty, and no bookmark is added below.
             If intTypeOfProcess = 1 Or intTypeOfProcess = 2 Or intTypeOfProcess = 3 Then 'Template
                 WordSel.TypeText(PropSet.bookmarkdisp)
@@ -271,6 +274,8 @@ Public Class frm_Panelmain
                 WordRng = doc.Range(WordSel.Start - PropSet.bookmarkdisp.Length, WordSel.End)
 
                 bookamarkname = PropSet.bookmarkname
+            Else
+                WordSel.TypeText(PropSetList.DropItemdata)
             End If
 
             Dim i As Integer
@@ -891,8 +896,8 @@ Public Class frm_Panelmain
 #Region "SaveDocument"
 
     ''' <summary>
-    ''' Saves the template document to the given file and closes it. Errors are swallowed, so the
-    ''' caller cannot tell whether the save succeeded.
+    ''' Saves the template document to the given file and closes it. Errors are passed on to the
+    ''' caller.
     ''' </summary>
     Public Sub SaveDocument(ByVal docfilename As String)
         Try
@@ -906,7 +911,7 @@ Public Class frm_Panelmain
             axFrameDManProcess1.Close()
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -980,7 +985,7 @@ Public Class frm_Panelmain
 
 #Region "Add Header"
     ''' <summary>
-    ''' For every section of the preview document, it sets the text of Footers(0) to a space and a
+    ''' For every section of the preview document, it sets the text of the primary footer to a space and a
     ''' line break in black 12-point type. Errors are not caught here, so they reach the caller.
     ''' </summary>
     Public Sub AddHeader()
@@ -994,7 +999,7 @@ Public Class frm_Panelmain
 
         For Each wSection In doc.Sections
             ' The font is set on the range before its text is replaced.
-            WRange = wSection.Footers(0).Range
+            WRange = wSection.Footers(1).Range
 
             WRange.Font.ColorIndex = Word.WdColorIndex.wdBlack
             WRange.Font.Size = 12
@@ -1159,14 +1164,17 @@ Public Class frm_Panelmain
 
 
                     doc = CType(axFrameDManProcess1.ActiveDocument(), Word.Document)
-                    For Each item In doc.Bookmarks
+                    For Each item In Module1Quick(doc.Bookmarks)
                         ' Bookmarks with blank text are skipped, matching the filter in
                         ' Module1Quick.
                         If item.Range.Text.ToString().Trim().Length > 0 Then
                             If myNewTable.Contains(item.Name) Then
                                 ' The value is looked up by the trimmed name. A Nothing value
                                 ' concatenated with " " writes a single space.
-                                item.Range.Text = myNewTable.Item(item.Name.Trim) & " "
+                                Dim bkName As String = item.Name
+                                Dim bkRange As Word.Range = item.Range
+                                bkRange.Text = myNewTable.Item(bkName.Trim) & " "
+                                doc.Bookmarks.Add(bkName, bkRange)
                             End If
                         End If
 
@@ -1555,6 +1563,7 @@ Public Class frm_Panelmain
                         End If
                     End If
                 End If
+                mFrm.Dispose()
 
             End If
         End If
