@@ -302,11 +302,12 @@ Public Class frm_PanelmainBM
       Dim win32doc As Microsoft.Office.Interop.Word.Document = XDoc.ActiveDocument
       Dim win32Sel As Word.Selection = win32doc.Application.Selection()
       If win32Sel.Sentences.Last.Text.Contains("#") Then
-        objSeleWords = New clsWord()
-        objSeleWords.StartPos = win32Sel.Sentences.Last.Start
-        objSeleWords.EndPos = win32Sel.Sentences.Last.End
-        objSeleWords.Sentance = win32Sel.Sentences.Last.Text
-        objSeleWords.SplitWord()
+        Dim objNewWords As clsWord = New clsWord()
+        objNewWords.StartPos = win32Sel.Sentences.Last.Start
+        objNewWords.EndPos = win32Sel.Sentences.Last.End
+        objNewWords.Sentance = win32Sel.Sentences.Last.Text
+        objNewWords.SplitWord()
+        objSeleWords = objNewWords
       End If
 
       ' Released in reverse order of acquisition.
@@ -343,6 +344,7 @@ Public Class frm_PanelmainBM
   ''' style; any failure is ignored.
   ''' </summary>
   Private Sub frm_PanelmainBM_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    RemoveHandler MousekDown, AddressOf Mouseclicked
     Try
       If CDFMain.AxFramerControl2.DocumentStyle <> WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow Then
         CDFMain.AxFramerControl2.DocumentStyle = WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow
@@ -403,12 +405,12 @@ Public Class frm_PanelmainBM
         strbkname = frm_PanelMaintabBM.dragiteminfo.bookmarkname
       End If
 
-      ' Numbering starts at 98 and steps past names already taken. With name Item, at least three
-      ' bookmarks, and Item_98 and Item_99 present, the loop stops on Item_100. The loop runs at
-      ' most Count-1 times, so with zero or one bookmark in the document the suffix stays 98.
+      ' Numbering starts at 98 and steps past names already taken. With name Item, and Item_98
+      ' and Item_99 present, the loop stops on Item_100. The loop runs at most Count times, so it
+      ' always reaches a suffix that no bookmark holds.
       Dim intbookmarkcount As Integer = 98
       If strbkname.Trim.Length > 0 Then
-        For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count - 1
+        For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count
 
           If Not (wordcurrentdoc.Bookmarks.Exists(strbkname & "_" & intbookmarkcount)) Then
             Exit For
@@ -436,8 +438,7 @@ Public Class frm_PanelmainBM
       System.Runtime.InteropServices.Marshal.ReleaseComObject(wordcurrentdoc)
       ' Returns focus to the document control and pumps pending messages so the edit shows at
       ' once.
-      AxFramerControl4.Select()
-      System.Windows.Forms.Application.DoEvents()
+      Me.BeginInvoke(New MethodInvoker(AddressOf RefreshDoc))
     Catch ex As Exception
 
     End Try
@@ -684,7 +685,7 @@ Public Class frm_PanelmainBM
     rng = wordcurrentdoc.Range(objSeleWords.NewWordStartPos, objSeleWords.NewWordStartPos + bookmarkdisp.Length)
 
     Dim intbookmarkcount As Integer = 98
-    For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count - 1
+    For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count
       If Not (wordcurrentdoc.Bookmarks.Exists(bookmarkname & "_" & intbookmarkcount)) Then
         Exit For
       End If
@@ -731,7 +732,7 @@ Public Class frm_PanelmainBM
     Dim intulbookmarkcount As Integer = 98
     If BookMarkType = frm_PanelMaintabBM.ImagePath.FigurePath Then
       strbookmarkname = "FIG"
-      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count - 1
+      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count
         If Not (wordcurrentdoc.Bookmarks.Exists(strbookmarkname & intulbookmarkcount)) Then
           Exit For
         End If
@@ -740,7 +741,7 @@ Public Class frm_PanelmainBM
 
     ElseIf BookMarkType = frm_PanelMaintabBM.ImagePath.AlbumBigImagePath Then
       strbookmarkname = "AL_Big_Image"
-      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count - 1
+      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count
         If Not (wordcurrentdoc.Bookmarks.Exists(strbookmarkname & intulbookmarkcount)) Then
           Exit For
         End If
@@ -748,7 +749,7 @@ Public Class frm_PanelmainBM
       Next
     ElseIf BookMarkType = frm_PanelMaintabBM.ImagePath.AlbumSmallImagePath Then
       strbookmarkname = "AL_Sml_Image"
-      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count - 1
+      For i As Integer = 1 To wordcurrentdoc.Bookmarks.Count
         If Not (wordcurrentdoc.Bookmarks.Exists(strbookmarkname & intulbookmarkcount)) Then
           Exit For
         End If
@@ -1024,12 +1025,15 @@ Public Class frm_PanelmainBM
       If htData IsNot Nothing Then
         If htData.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
-          For Each objBookmark In wordcurrentdoc.Bookmarks
+          For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
             If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
               If htData.Contains(objBookmark.Name) Then
                 ' The lookup uses the trimmed name, while the Contains check above uses the
                 ' untrimmed one.
-                objBookmark.Range.Text = htData(objBookmark.Name.Trim) & "  "
+                Dim bkName As String = objBookmark.Name
+                Dim bkRange As Word.Range = objBookmark.Range
+                bkRange.Text = htData(bkName.Trim) & "  "
+                wordcurrentdoc.Bookmarks.Add(bkName, bkRange)
               End If
             End If
           Next
@@ -1057,10 +1061,13 @@ Public Class frm_PanelmainBM
       If bookmarkwithdata IsNot Nothing Then
         If bookmarkwithdata.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
-          For Each objBookmark In wordcurrentdoc.Bookmarks
+          For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
             If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
               If bookmarkwithdata.Contains(objBookmark.Name) Then
-                objBookmark.Range.Text = bookmarkwithdata(objBookmark.Name.Trim) & "  "
+                Dim bkName As String = objBookmark.Name
+                Dim bkRange As Word.Range = objBookmark.Range
+                bkRange.Text = bookmarkwithdata(bkName.Trim) & "  "
+                wordcurrentdoc.Bookmarks.Add(bkName, bkRange)
               End If
             End If
           Next
@@ -1129,8 +1136,11 @@ Public Class frm_PanelmainBM
                 Exit For
               End If
             Next
+            Dim blnFirstSkipped As Boolean = False
             For Each objOtherRow In tblDirPre
-              If objOtherRow.IsActive = 1 And objOtherRow.DesignationID <> 1 Then
+              If objOtherRow.IsActive = 1 And objOtherRow.DesignationID = 1 And Not blnFirstSkipped Then
+                blnFirstSkipped = True
+              ElseIf objOtherRow.IsActive = 1 Then
                 objTable.Cell(intCurRow, intCol).Range.Text = Me.ConvertCase(NullToString(objOtherRow.DirectorName).Trim, 3)
                 objTable.Cell(intCurRow, intCol + 1).Range.Text = Me.ConvertCase(NullToString(objOtherRow.Designation).Trim, 3)
                 intCurRow = intCurRow + 1
@@ -1209,10 +1219,13 @@ Public Class frm_PanelmainBM
       If htData IsNot Nothing Then
         If htData.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
-          For Each objBookmark In wordcurrentdoc.Bookmarks
+          For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
             If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
               If htData.Contains(objBookmark.Name) Then
-                objBookmark.Range.Text = htData(objBookmark.Name.Trim) & "  "
+                Dim bkName As String = objBookmark.Name
+                Dim bkRange As Word.Range = objBookmark.Range
+                bkRange.Text = htData(bkName.Trim) & "  "
+                wordcurrentdoc.Bookmarks.Add(bkName, bkRange)
               End If
             End If
           Next
@@ -1339,7 +1352,7 @@ Public Class frm_PanelmainBM
                           ' City and state names come from GetCityName and GetStateName by id; a
                           ' null id is passed as 0.
                           strAddress = strAddress & GetCityName(CInt(NullToValue(drAddress(0)("CityID"), "0"))).Trim & ", "
-                          strAddress += GetStateName(CInt(NullToValue(drAddress(0)("StateID"), "0"))).Trim
+                          strAddress += GetStateName(CInt(NullToValue(drAddress(0)("StateID"), "0"))).Trim & ", "
                           strAddress = strAddress & NullToString(drAddress(0)("PinCode")).Trim & "  "
                           If Not htData.Contains(objBookmark.Name) Then
                             htData.Add(objBookmark.Name, ConvertCase(strAddress, 3))
@@ -1370,7 +1383,7 @@ Public Class frm_PanelmainBM
                             strCorrAddress = strCorrAddress & NullToString(drCorrAddress(0)("Area")).Trim & ", "
                           End If
                           strCorrAddress = strCorrAddress & GetCityName(CInt(NullToValue(drCorrAddress(0)("CityID"), "0"))).Trim & ", "
-                          strCorrAddress += GetStateName(CInt(NullToValue(drCorrAddress(0)("StateID"), "0"))).Trim
+                          strCorrAddress += GetStateName(CInt(NullToValue(drCorrAddress(0)("StateID"), "0"))).Trim & ", "
                           strCorrAddress += NullToString(drCorrAddress(0)("PinCode")).Trim
                           If Not htData.Contains(objBookmark.Name) Then
                             htData.Add(objBookmark.Name, ConvertCase(strCorrAddress, 3))
@@ -1564,6 +1577,7 @@ Public Class frm_PanelmainBM
             htData = New Hashtable
           End If
         End If
+        frmRuntime.Dispose()
       End If
     End If
     Return htData
