@@ -20,7 +20,7 @@ Public Class frm_ResolutionMaster
     Private dtsResolution As DataSet
     ''' <summary>
     ''' Id of the saved resolution picked on the ResMaster tab; set to 0 by
-    ''' Clear_Controls_ResolutionMaster, and IsValidmodify treats -1 as not chosen.
+    ''' Clear_Controls_ResolutionMaster, and IsValidmodify treats 0 or less as not chosen.
     ''' </summary>
     Private intResMasterId As Integer
     ''' <summary>
@@ -104,8 +104,8 @@ Public Class frm_ResolutionMaster
     End Sub
 
     ''' <summary>
-    ''' Shows every cached saved resolution, unfiltered, in three columns: Name, ResoType and the
-    ''' hidden zero-width TypeMasId.
+    ''' Shows every cached saved resolution, unfiltered, in columns Name, ResoType and the hidden
+    ''' zero-width TypeMasId, with the record ID as a fourth sub-item.
     ''' </summary>
     Private Sub LoadResolution()
         If Not dtsResolutionMaster Is Nothing Then
@@ -116,6 +116,7 @@ Public Class frm_ResolutionMaster
                     item1 = lvw_ResMaster.Items.Add(NullToString(dr("Name")))
                     item1.SubItems.Add(NullToString(dr("ResoType")))
                     item1.SubItems.Add(NullToString(dr("TypeMasId")))
+                    item1.SubItems.Add(NullToString(dr("ID")))
                 Next
             End If
         End If
@@ -135,6 +136,7 @@ Public Class frm_ResolutionMaster
                     item1 = lvw_ResMaster.Items.Add(NullToString(dr("Name")))
                     item1.SubItems.Add(NullToString(dr("ResoType")))
                     item1.SubItems.Add(CStr(inttype))
+                    item1.SubItems.Add(NullToString(dr("ID")))
                 Next
             End If
         End If
@@ -180,6 +182,7 @@ Public Class frm_ResolutionMaster
                     boolfrm = True
                     txt_Name.Text = ""
                     lvw_restype.Visible = False
+                    boolfrm = False
                     If Not m_dtResolution.vso Is Nothing Then
                         m_dtResolution.vso.ClearWordDocument()
                     End If
@@ -202,7 +205,7 @@ Public Class frm_ResolutionMaster
             Dim res As DialogResult = MessageBox.Show(gc_strMandatoryFieldMsg, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_Name.Focus()
         Else
-            If intResMastertypeId = -1 Then
+            If intResMastertypeId <= 0 Then
                 IsValid = False
                 MessageBox.Show("Choose Restype to Continue.", gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txt_restype.Focus()
@@ -287,8 +290,8 @@ Public Class frm_ResolutionMaster
     End Sub
     ''' <summary>
     ''' Does nothing without an open editor. The record is fetched by id and filtered again with
-    ''' "ID=" plus the id. Its Data bytes replace Temp.dot, which the editor then opens. Exceptions
-    ''' here are swallowed, so a failed load leaves the editor unchanged with no message.
+    ''' "ID=" plus the id. Its Data bytes replace Temp.dot, which the editor then opens. If the load
+    ''' fails, a message is shown and the ResMaster tab and the editor are cleared.
     ''' </summary>
     Private Sub LoadResolutionFile(ByVal intid As Integer)
         If Not m_dtResolution.vso Is Nothing Then
@@ -302,10 +305,13 @@ Public Class frm_ResolutionMaster
                         Try
                             If (IO.File.Exists(Application.StartupPath & "\Template\Temp.dot")) Then
                                 IO.File.Delete(Application.StartupPath & "\Template\Temp.dot")
-                                IO.File.WriteAllBytes(Application.StartupPath & "\Template\Temp.dot", CType(drdResol(0)("Data"), Byte()))
-                                m_dtResolution.vso.OpenDocument(Application.StartupPath & "\Template\Temp.dot")
                             End If
+                            IO.File.WriteAllBytes(Application.StartupPath & "\Template\Temp.dot", CType(drdResol(0)("Data"), Byte()))
+                            m_dtResolution.vso.OpenDocument(Application.StartupPath & "\Template\Temp.dot")
                         Catch ex As Exception
+                            Clear_Controls_ResolutionMaster()
+                            LoadResolution()
+                            MessageBox.Show(ex.Message, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End Try
                     End If
                 End If
@@ -348,7 +354,7 @@ Public Class frm_ResolutionMaster
     ''' </summary>
     Public Function IsValidmodify() As Boolean
         IsValidmodify = True
-        If txt_NameM.Text.Trim.Length = 0 Or intResMasterId = -1 Then
+        If txt_NameM.Text.Trim.Length = 0 Or intResMasterId <= 0 Then
             IsValidmodify = False
             MessageBox.Show(gc_strMandatoryFieldMsg, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_NameM.Focus()
@@ -450,12 +456,12 @@ Public Class frm_ResolutionMaster
     ''' </summary>
     Private Sub SelectResMaster()
         If lvw_ResMaster.SelectedItems.Count > 0 Then
-            intResMasterId = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(1).Text, ""))
+            intResMasterId = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(3).Text, ""))
             boolfrmd = True
-            txt_NameM.Text = lvw_ResMaster.SelectedItems(0).SubItems(2).Text
+            txt_NameM.Text = lvw_ResMaster.SelectedItems(0).SubItems(0).Text
             lvw_ResMaster.Visible = False
             boolfrmm = True
-            intResMastertypeIdm = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(1).Text, ""))
+            intResMastertypeIdm = CInt(NullToValue(lvw_ResMaster.SelectedItems(0).SubItems(2).Text, ""))
             txt_Restypem.Text = GetResTypeById(intResMastertypeIdm)
             lvw_ResTypeM.Visible = False
             boolfrmm = False
