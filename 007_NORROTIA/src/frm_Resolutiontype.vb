@@ -79,7 +79,7 @@ Public Class frm_Resolutiontype
             OBJ_BrasatiaException = BrasatiaException.BrasatiaException.getNewObject
             OBJ_WordUtility_BLL = New W23ACBLL.WordUtility_BLL
             OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ID = int_TempID
-            OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ResName = CStr(Me.txt_NodeName.Text)
+            OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ResName = CStr(Me.txt_NodeName.Text.Trim)
 
             OBJ_WordUtility_BLL.Data_ResolutionTypeMas.Flag_N1 = int_Flag_N1
             OBJ_WordUtility_BLL.AddResolutionTypeMas()
