@@ -34,14 +34,14 @@ Public Class frm_RightPanel
   End Sub
 
   Private Sub FillList()
-    ' Each row gets three columns: the display text, ToMany plus that text, and the number 1.
+    ' Each row gets three columns: the display text, the number 1, and ToMany plus that text.
     lvw_Diclist.Items.Clear()
     Dim dsComp As DataSet
     Dim lvwitem As ListViewItem
     Dim lvwsubitm As ListViewItem.ListViewSubItem
     lvwitem = lvw_Diclist.Items.Add(Presentation.DefaultDir)
-    lvwsubitm = lvwitem.SubItems.Add(ToMany & Presentation.DefaultDir)
     lvwsubitm = lvwitem.SubItems.Add(1)
+    lvwsubitm = lvwitem.SubItems.Add(ToMany & Presentation.DefaultDir)
     Dim Comp1 As DirectorMaster
     Comp1 = New DirectorMaster
     dsComp = Comp1.GetCompDetails(W23ACEntity.Presentation.DefaultDirectorId)
@@ -56,6 +56,7 @@ Public Class frm_RightPanel
             ' country are always added, with null ids read as 0. For example, from an empty
             ' compadd, "12 Main St", an empty Address2, "Pune", state "MH", country "India" and
             ' pin "411001" give "12 Main St-Pune-MH-India 411001".
+            compadd = ""
             If FormatText(Rowadd(0)(Address1)).Trim.Length > 0 Then
               compadd = FormatText(Rowadd(0)(Address1)).Trim & "-"
             End If
@@ -73,8 +74,8 @@ Public Class frm_RightPanel
             compadd = compadd & FormatText(Rowadd(0)(PinCode)).Trim
             NameAddress = compadd
             lvwitem = lvw_Diclist.Items.Add(compadd)
-            lvwsubitm = lvwitem.SubItems.Add(ToMany & compadd)
             lvwsubitm = lvwitem.SubItems.Add(1)
+            lvwsubitm = lvwitem.SubItems.Add(ToMany & compadd)
           End If
         End If
       End If
@@ -84,8 +85,8 @@ Public Class frm_RightPanel
           ' First, middle and last names are joined with no separator, and nulls become empty
           ' strings.
           lvwitem = lvw_Diclist.Items.Add(IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(FirstName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(MiddleName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(LastName), ""))
-          lvwitem.SubItems.Add(ToMany & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(FirstName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(MiddleName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(LastName), ""))
           lvwsubitm = lvwitem.SubItems.Add(1)
+          lvwitem.SubItems.Add(ToMany & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(FirstName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(MiddleName), "") & IsNullValue(dsComp.Tables(CompCon).Rows(CompConRw)(LastName), ""))
         Next
       End If
     End If
@@ -156,9 +157,10 @@ Public Class frm_RightPanel
   End Sub
 
   ''' <summary>
-  ''' Needs Finditem to have run first, because m_SeleWords is only assigned there.
+  ''' Does nothing until Finditem has run, because m_SeleWords is only assigned there.
   ''' </summary>
   Private Sub lvw_Diclist_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lvw_Diclist.MouseDoubleClick
+    If m_SeleWords Is Nothing Then Exit Sub
     If lvw_Diclist.SelectedItems.Count > 0 Then
       If m_SeleWords.NewSenttoRep = lvw_Diclist.SelectedItems(0).Text Then
         m_SeleWords.SetNewReplacePos()
