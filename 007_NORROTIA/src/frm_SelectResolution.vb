@@ -132,8 +132,8 @@ Public Class frm_SelectResolution
                     _dr = result(i)
                     _item = Me.lvw_ResMaster.Items.Add(_dr("Code"))
                     _ItemValue = _item.SubItems.Add(_dr("Name"))
-                    ' The third column gets the type id passed in, not a value read from the row.
-                    _item.SubItems.Add(ResTypeId)
+                    ' The third column gets the row's resolution id.
+                    _item.SubItems.Add(_dr("ResolutionId"))
                     i += 1
                 End While
             End If
