@@ -78,6 +78,9 @@ Public Class frm_SelectdelFyear
 
             End If
         Catch ex As Exception
+            If Waitfrm IsNot Nothing AndAlso Not Waitfrm.IsDisposed Then
+                Waitfrm.Close()
+            End If
             ' When there is an inner exception, its message becomes the box caption in place of
             ' Var_c.
             If ex.InnerException IsNot Nothing Then
