@@ -81,6 +81,11 @@ Public Class frm_ServerSetting
 
             frmWait.Dispose()
         Catch ex As Exception
+            If frmWait IsNot Nothing AndAlso Not frmWait.IsDisposed Then
+                frmWait.Close()
+                frmWait.Dispose()
+            End If
+            MessageBox.Show(Me, ex.Message, "Server Name", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
