@@ -49,10 +49,10 @@ Partial Public Class frm_ShareAllotment
         ' lookup. Zero or a negative value only sets the second label.
         If (m_nCompanyID > 0) Then
           init_dtgrdWasa2Mn()
-          ' The meeting dataset is reloaded on the line above, so getCompanyID searches fresh
+          ' The meeting dataset is reloaded on the line above, so getMeetingID searches fresh
           ' rows. It returns 0 when nothing matches, and in that case the combo selection is left
           ' alone.
-          Me.m_nShareAllotMeetingID = getCompanyID(m_nCompanyID)
+          Me.m_nShareAllotMeetingID = getMeetingID(m_nCompanyID)
           If (m_nShareAllotMeetingID > 0) Then
             Dim nIndex As Integer = 0
             ' Items and ItemData are filled in step by clear_cmbCapitalType. The position of the
@@ -69,7 +69,7 @@ Partial Public Class frm_ShareAllotment
       Case 90
         clear_dtgrdCapitalDetails()
         clear_dtgrdCapitalAllot()
-        Me.m_nShareAllotMeetingID = CInt(Me.cmbCapitalType.ItemData(Me.cmbCapitalType.SelectedIndex))
+        Me.m_nShareAllotMeetingID = CInt(Val(CStr(Me.cmbCapitalType.ItemData(Me.cmbCapitalType.SelectedIndex))))
         If (Me.m_nShareAllotMeetingID > 0) Then
           ' The datasets are loaded before any lookup or grid fill, because every find and show
           ' method below filters these cached datasets rather than querying directly.
@@ -290,6 +290,21 @@ Partial Public Class frm_ShareAllotment
     End If
   End Function
   ''' <summary>
+  ''' Returns the ShareBoardMeetingID of the first ShareBoardMeeting row whose CompanyID equals the
+  ''' argument, or 0 when no row matches.
+  ''' </summary>
+  Private Function getMeetingID(ByVal nCompanyID As Integer) As Integer
+    getMeetingID = 0
+    If (m_oShareBoardMeeting_MBP1_DS IsNot Nothing) Then
+      If (m_oShareBoardMeeting_MBP1_DS.Tables("ShareBoardMeeting") IsNot Nothing) Then
+        Dim arrRow() As DataRow = m_oShareBoardMeeting_MBP1_DS.Tables("ShareBoardMeeting").Select("CompanyID =" & CStr(nCompanyID))
+        If (arrRow.Length > 0) Then
+          getMeetingID = CInt(AntiXss(arrRow(0)("ShareBoardMeetingID"), "INT"))
+        End If
+      End If
+    End If
+  End Function
+  ''' <summary>
   ''' Sums NoOfShareAllotment over the ShareAllotment rows with a matching ShareIncDecMeetingID,
   ''' then writes three totals. Example: two matching rows of 100 and 250 give 350 shares. With
   ''' m_fRemainPrice at 2.5 the value is 875, and with m_nOriNoOfShare at 1000 the remainder is 650.
@@ -448,14 +463,14 @@ Partial Public Class frm_ShareAllotment
                 End If
 
                 If (bSharAllotDataViewAsIssued) Then
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareIncDecDetail_ShareIssuedOnPaid).Value = True
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareIncDecDetail_ShareIssuedOnPaid).Value = True
                 Else
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareIncDecDetail_ShareIssuedOnPaid).Value = False
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareIncDecDetail_ShareIssuedOnPaid).Value = False
                 End If
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_PartnerName).Value = getApplicantName(CInt(AntiXss(arrRow(n)("ApplicantID"), "INT")))
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_PartnerName).ReadOnly = False
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_CapitalAllotment).Value = AntiXss(arrRow(n)("OriAmount"), "NUMBER")
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_CapitalAllotment).ReadOnly = False
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_PartnerName).Value = getApplicantName(CInt(AntiXss(arrRow(n)("ApplicantID"), "INT")))
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_PartnerName).ReadOnly = False
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_CapitalAllotment).Value = AntiXss(arrRow(n)("OriAmount"), "NUMBER")
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_CapitalAllotment).ReadOnly = False
                 ' m_fOriPrice is only ever added to here. The sum therefore carries over from
                 ' earlier calls.
                 m_fOriPrice = CDbl(m_fOriPrice + AntiXss(arrRow(n)("OriAmount"), "NUMBER"))
@@ -465,35 +480,35 @@ Partial Public Class frm_ShareAllotment
                 If (m_nApplicantID <> 0) Then
                   nSharAllot = getSharAllotPrice(m_nApplicantID)
                   If (nSharAllot > FLOAT_TYPE_0) Then
-                    Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_CapitalAllotmentPrice).Value = nSharAllot
+                    Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_CapitalAllotmentPrice).Value = nSharAllot
                   Else
-                    Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_CapitalAllotmentPrice).Value = INT_TYPE_0
+                    Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_CapitalAllotmentPrice).Value = INT_TYPE_0
                   End If
                 End If
 
                 ' The paid amount and paid type start at 0 and are left editable for entry.
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_AmountPaid).Value = INT_TYPE_0
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_AmountPaid).ReadOnly = False
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_AmountPaid).Value = INT_TYPE_0
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_AmountPaid).ReadOnly = False
 
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_PaidType).Value = INT_TYPE_0
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_PaidType).ReadOnly = False
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_PaidType).Value = INT_TYPE_0
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_PaidType).ReadOnly = False
 
                 ' The share total cell shows the ID when it is positive, and 0 otherwise.
                 If (m_nApplicantID > 0) Then
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareTotal).Value = m_nApplicantID
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareTotal).Value = m_nApplicantID
                 Else
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareTotal).Value = INT_TYPE_0
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareTotal).Value = INT_TYPE_0
                 End If
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareTotal).ReadOnly = False
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareTotal).ReadOnly = False
 
-                Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareIncDecID).Value = m_nShareAllotMeetingID
+                Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareIncDecID).Value = m_nShareAllotMeetingID
                 Dim nMinSerialNo As Integer = 0
                 nMinSerialNo = getMinSerialNo(m_nApplicantID)
                 ' A minimum serial of zero or below is shown as 0.
                 If (nMinSerialNo > 0) Then
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareIncDecSerial).Value = nMinSerialNo
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareIncDecSerial).Value = nMinSerialNo
                 Else
-                  Me.dtgrdCapitalAllot.Rows(n).Cells(nColIndex_ShareAllotment_ShareIncDecSerial).Value = INT_TYPE_0
+                  Me.dtgrdCapitalAllot.Rows(nRow).Cells(nColIndex_ShareAllotment_ShareIncDecSerial).Value = INT_TYPE_0
                 End If
               End If
             Next
@@ -626,7 +641,7 @@ Partial Public Class frm_ShareAllotment
         Me.pnlFounder.Height = nPnlFounderVeryLowHeight
         ' lnkFounderPanel is set only here and in the first pass's branch for a hidden detail area
         ' with a visible allotment area. In every other combination it keeps its previous text.
-        Me.lnkFounderPanel.Text = "+ แสดงรายละเอียดทุนจดทะเบียน"
+        Me.lnkFounderPanel.Text = "+ แสดงข้อมูลการตรวจนับหุ้น"
         Me.chkSelectAll.Visible = False
         Me.btnDeleteCapitalDetails.Visible = False
       End If
