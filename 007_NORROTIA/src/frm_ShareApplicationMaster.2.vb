@@ -83,7 +83,7 @@ Partial Public Class frm_ShareApplicationMaster
 
     ''' <summary>
     ''' Runs the setup for one form action constant. Any exception stops the current branch at the
-    ''' step that threw and is caught at the end without being reported or rethrown, so every later
+    ''' step that threw and is caught at the end, where its message is shown but not rethrown, so every later
     ''' step of that branch is skipped.
     ''' </summary>
     Private Sub Sendoption(ByVal frm_action As Integer)
@@ -230,6 +230,7 @@ Partial Public Class frm_ShareApplicationMaster
                     Me.Close()
             End Select
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
