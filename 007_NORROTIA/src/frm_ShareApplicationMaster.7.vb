@@ -39,7 +39,11 @@ Partial Public Class frm_ShareApplicationMaster
                     linecode = CInt(CIntVal(dr(0)(CN_Line_Item_ID)))
                     sing_Price_Cost = CDblVal(dr(0)(CN_Value))
                     Me.txt_ppc.Text = sing_Price_Cost
-                    sing_foe_Cost = CDblVal(dr(1)(CN_Value))
+                    If dr.Length > 1 Then
+                        sing_foe_Cost = CDblVal(dr(1)(CN_Value))
+                    Else
+                        sing_foe_Cost = 0
+                    End If
                     Me.txt_foec.Text = sing_foe_Cost
                     ' A unit count that Val reads as 0 or less, blank text included, brings up a
                     ' warning and sends focus back to the units box; the costs already written
