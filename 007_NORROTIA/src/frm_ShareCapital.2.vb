@@ -116,13 +116,15 @@ Partial Public Class frm_ShareCapital
         ' Lets the wait window paint before the blocking load starts.
         Application.DoEvents()
 
-        LoadShareCapital()
-
-        ' If LoadShareCapital throws, these lines are skipped and the wait window stays open.
-        Me.waitForm.Close()
-        Application.DoEvents()
-        Me.waitForm.Dispose()
-        Application.DoEvents()
+        Try
+            LoadShareCapital()
+        Finally
+            ' These lines run even if LoadShareCapital throws, so the wait window is always closed.
+            Me.waitForm.Close()
+            Application.DoEvents()
+            Me.waitForm.Dispose()
+            Application.DoEvents()
+        End Try
 
     End Sub
 
