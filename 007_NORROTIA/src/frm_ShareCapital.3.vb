@@ -50,7 +50,7 @@ Partial Public Class frm_ShareCapital
         If m_DataSet.Tables(VSS1) IsNot Nothing Then
             If m_DataSet.Tables(VSS1).Rows.Count > VS0 Then
                 m_ctrlTextBox.Text = CorpDetails(m_DataSet.Tables(VSS1).Rows(VS0).Item("Value"), AmtStyle)
-                m_ctrlTextBox.Tag = CorpDetails(m_DataSet.Tables(VSS1).Rows(VS44).Item("Fact_ID"), VSS16)
+                m_ctrlTextBox.Tag = CorpDetails(m_DataSet.Tables(VSS1).Rows(VS0).Item("Fact_ID"), VSS16)
 
             End If
         End If
