@@ -8,7 +8,7 @@ Partial Public Class frm_ShareCapital
     Private Sub EditorForm_Load_REF(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVillaCount.TextChanged
         ' Val reads only leading digits, so an empty or non-numeric count compares as 0; when
         ' neither count exceeds its limit, txtExtraAmount is also reset to 0.
-        If Val(CType(Me.txtVillaCount, TextBox).Text) > Val(VillaNo) Or Val(CType(Me.txtAubCount, TextBox).Text) > Val(AubNo) Then CType(Me.txtExtraAmount, Control).Enabled = True Else CType(Me.txtExtraAmount, Control).Enabled = True : CType(Me.txtExtraAmount, TextBox).Text = 0
+        If Val(CType(Me.txtVillaCount, TextBox).Text) > Val(VillaNo) Or Val(CType(Me.txtAubCount, TextBox).Text) > Val(AubNo) Then CType(Me.txtExtraAmount, Control).Enabled = False Else CType(Me.txtExtraAmount, Control).Enabled = True : CType(Me.txtExtraAmount, TextBox).Text = 0
 
 
     End Sub
