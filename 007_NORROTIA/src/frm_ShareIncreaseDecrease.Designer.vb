@@ -87,7 +87,7 @@ Partial Class frm_ShareIncreaseDecrease
         Me.GroupBox2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox2.Location = New System.Drawing.Point(12, 43)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(714, 178)
+        Me.GroupBox2.Size = New System.Drawing.Size(714, 192)
         Me.GroupBox2.TabIndex = 205
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Share Increase Decrease"
@@ -272,7 +272,7 @@ Partial Class frm_ShareIncreaseDecrease
         Me.btn_save.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_save.Location = New System.Drawing.Point(547, 176)
+        Me.btn_save.Location = New System.Drawing.Point(547, 162)
         Me.btn_save.Name = "btn_save"
         Me.btn_save.Size = New System.Drawing.Size(68, 24)
         Me.btn_save.TabIndex = 201
@@ -285,7 +285,7 @@ Partial Class frm_ShareIncreaseDecrease
         Me.btn_Close.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(619, 176)
+        Me.btn_Close.Location = New System.Drawing.Point(619, 162)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(72, 24)
         Me.btn_Close.TabIndex = 202
