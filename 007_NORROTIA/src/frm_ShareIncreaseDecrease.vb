@@ -39,7 +39,7 @@ Partial Public Class frm_ShareIncreaseDecrease
     Public Sub Sendoption(ByVal FrmType As String, ByRef prmByRefAuthCapMasterId As Integer, ByVal prmIncDecPKId As Integer)
 
         UtilityCSB.SetFormProperties(Me)
-        FrmType = FrmType
+        Me.FrmType = FrmType
 
         ' Only the incoming value is read; the ByRef parameter is never written back to the
         ' caller.
@@ -272,8 +272,8 @@ Partial Public Class frm_ShareIncreaseDecrease
             obShareIncDec.DataShareIncreaseDecrease.ShareValChangeType = CType(cmb_ShareValChangeType.ItemData(Me.cmb_ShareValChangeType.SelectedIndex), Integer)
         End If
 
-        ' Val reads only the leading numeric part of the text. For example, "1,000" gives 1
-        ' because parsing stops at the comma, and empty text gives 0.
+        ' Val (UtilHelper.Val) drops thousands commas, then reads the leading numeric part of the
+        ' text. For example, "1,000" gives 1000, and empty text gives 0.
         obShareIncDec.DataShareIncreaseDecrease.IncreaseOrDecreaseVal = Val(txt_IncreaseOrDecreaseVal.Text.Trim)
         ' Both Add calls run on the filled data object before Insert, which performs the database
         ' write and returns whether it succeeded.
@@ -323,7 +323,7 @@ Partial Public Class frm_ShareIncreaseDecrease
                 Exit Function
             End If
 
-            If cmb_ShareValChangeType.SelectedIndex = Declaration.ZeroConst Or cmb_ShareValChangeType.SelectedIndex = Declaration.OneConst Then
+            If cmb_ShareValChangeType.SelectedIndex < Declaration.ZeroConst Then
                 Dim optres As DialogResult = MessageBox.Show(Declaration.SharevaltypechangeMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconWarning)
                 cmb_ShareValChangeType.Focus()
                 Exit Function
