@@ -135,7 +135,7 @@ Partial Public Class frm_SharePaymentDetail
             ' Share: 1500".
             If Me._htShareDividendAmt.ContainsKey(ucrShareCapitalFormat.ShareClass.Common_Stock) Then
                 If Val(Me._htShareDividendAmt.Item(ucrShareCapitalFormat.ShareClass.Common_Stock)) > clsConst.blankNumber Then
-                    Me.txtTotalCalPrice.Text = Me.txtTotalCalPrice.Text & "+ Preference Share: " & Me._htShareDividendAmt.Item(ucrShareCapitalFormat.ShareClass.Common_Stock).ToString
+                    Me.txtTotalCalPrice.Text = Me.txtTotalCalPrice.Text & "+ Common Share: " & Me._htShareDividendAmt.Item(ucrShareCapitalFormat.ShareClass.Common_Stock).ToString
                 End If
             End If
 
@@ -548,10 +548,14 @@ Partial Public Class frm_SharePaymentDetail
                                 Next
                             End If
                         End If
+                    Else
+                        Me._actvAuthShare = clsConst.blankNumber
+                        Me._currAuthShare = clsConst.blankNumber
+                        Me._sharePrice = clsConst.blankNumber
                     End If
 
                     ' Sits outside the row-count check, so when no authorised row matches it
-                    ' recomputes from the count and price left by the last call.
+                    ' multiplies the reset count and price and gives zero.
                     Me._totBalancePrice = Me._currAuthShare * Me._sharePrice
                 End If
             End If
