@@ -48,7 +48,7 @@ Partial Public Class frm_SharePaymentDetail
                     For Each drBI As DataRow In drBID
                         ' Each amount goes through ConvertNull before being added to the running
                         ' total.
-                        GetAmountPayable += ConvertNull(drBI(TBLRCPT3_amount), "")
+                        GetAmountPayable += ConvertNull(drBI(TBLRCPT3_amount), 0)
                     Next
                 End If
 
@@ -73,7 +73,7 @@ Partial Public Class frm_SharePaymentDetail
                 If drBID.Length > DrUpperBound Then
 
                     For Each drBI As DataRow In drBID
-                        GetAmountPaid += ConvertNull(drBI(TBLRCPT3_amount), "")
+                        GetAmountPaid += ConvertNull(drBI(TBLRCPT3_amount), 0)
                     Next
                 End If
             End If
