@@ -73,11 +73,14 @@ Public Class frm_Subsidiary
 
     Private Sub check_form(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_save.Click
 
-        ' Validation and saving run only when a record is loaded (m_Id not 0) or m_Option is above
-        ' the loaded row count; for example, with m_Option 3, m_RowCount 2 and m_Id 0, the else
-        ' branch runs.
+        ' Validation and saving run without a prompt only when a record is loaded (m_Id not 0) or
+        ' m_Option is above the loaded row count, and otherwise after the user answers Yes; for
+        ' example, with m_Option 3, m_RowCount 2 and m_Id 0, the else branch runs.
         If m_Option <= m_RowCount And m_Id = 0 Then
             Dim res As DialogResult = MessageBox.Show("Data anda belum di save , Anda mau save data ini ke dalam record sekarang? (" + CStr(m_Option) + ")", MsgBoxTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If res = DialogResult.Yes AndAlso validate_addsubsdata() = True Then
+                saveform()
+            End If
         Else
             If validate_addsubsdata() = True Then
                 saveform()
@@ -111,7 +114,7 @@ Public Class frm_Subsidiary
         ElseIf txt_CompName.Text.Trim.Length = 0 Then
             MessageBox.Show("Please input CompName", MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txt_CompName.Focus()
-        ElseIf cmb_Section.SelectedIndex = 0 Then
+        ElseIf cmb_Section.SelectedIndex <= 0 Then
             MessageBox.Show("Please choose section scheme", MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cmb_Section.Focus()
         ElseIf rbYes.Checked And (dt_From.Checked = False Or dt_To.Checked = False) Then
