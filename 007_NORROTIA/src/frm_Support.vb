@@ -43,7 +43,7 @@ Public Class frm_Support
                             ' one whose trimmed text equals VIEW in any case gets target "_self",
                             ' so the link opens in this browser.
                             For n = 0 To elmLogin.All.Count - 1
-                                If elmLogin.All(n).InnerText.Trim.ToUpper = "VIEW".Trim.ToUpper Then
+                                If (elmLogin.All(n).InnerText & "").Trim.ToUpper = "VIEW".Trim.ToUpper Then
                                     elmLogin.All(n).SetAttribute("target", "_self")
                                 End If
                             Next
@@ -71,7 +71,7 @@ Public Class frm_Support
                     Case Me.Currentpath.Trim.ToUpper.Contains("http://www.support-portal.example/tiki-index.php?page=Support".Trim.ToUpper)
                         Dim elmLogin As System.Windows.Forms.HtmlElement = Me.WebBrowser1.Document.GetElementById("outer")
                         For n = 0 To elmLogin.All.Count - 1
-                            If elmLogin.All(n).InnerText.Trim.ToUpper = "VIEW".Trim.ToUpper Then
+                            If (elmLogin.All(n).InnerText & "").Trim.ToUpper = "VIEW".Trim.ToUpper Then
                                 elmLogin.All(n).SetAttribute("target", "_self")
                             End If
                         Next
