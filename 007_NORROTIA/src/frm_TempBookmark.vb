@@ -73,7 +73,7 @@ Public Class frm_TempBookmark
     End Sub
     ''' <summary>
     ''' Reads only the first row of the master table. Every failure after the row check is caught
-    ''' and ignored, so the panel stays open with no document loaded.
+    ''' and reported, and saving is disabled so the stored master is not overwritten.
     ''' </summary>
     Private Sub OpenMaster()
         objWordBLL = New W23ACBLL.WordUtility_BLL
@@ -116,7 +116,8 @@ Public Class frm_TempBookmark
                             frm_mainAC.vso.OpenDocument(resFilePath)
                         End If
                     Catch ex As Exception
-
+                        Me.btn_Save.Enabled = False
+                        MessageBox.Show(ex.Message, W23ACCommonConst.MessageHeading, W23ACCommonConst.OkbuttonMessage, W23ACCommonConst.ErrorMessage)
                     End Try
                 End If
             End If
@@ -204,6 +205,7 @@ Public Class frm_TempBookmark
         Catch ex As Exception
 
         End Try
+        If Not finded Then bm_objwordds = Nothing
 
     End Sub
 
@@ -350,7 +352,7 @@ Public Class frm_TempBookmark
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, W23ACCommonConst.MessageHeading, W23ACCommonConst.OkbuttonMessage, W23ACCommonConst.ErrorMessage)
         End Try
 
     End Sub
