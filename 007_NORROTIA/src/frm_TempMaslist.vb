@@ -275,8 +275,8 @@ Public Class frm_TempMaslist
                         frm_right.Show(frm_menu.DockPanel1)
                         frm_leftMinut.Show(frm_menu.DockPanel1)
                         frm_right.AddNewDocument()
-                        frm_leftMinut.SendOption(OptionMode.ImportMas, IDS, 0)
-                        frm_right.SendOption(OptionMode.ImportMas, IDS)
+                        frm_leftMinut.SendOption(OptionMode.ImportMas, IDTemplate, 0)
+                        frm_right.SendOption(OptionMode.ImportMas, IDTemplate)
                         Me.Close()
                     End If
                 Else
@@ -363,6 +363,7 @@ Public Class frm_TempMaslist
         If e.KeyCode = Keys.Enter Then
             If lvw_templist.SelectedItems.Count > 0 Then
                 txt_Name.Text = lvw_templist.SelectedItems.Item(0).SubItems(1).Text
+                cmb_type.Text = lvw_templist.SelectedItems.Item(0).SubItems(2).Text.Trim
                 IDselect = Val(lvw_templist.SelectedItems.Item(0).SubItems(0).Text)
                 btn_add.Text = "Edit"
             End If
