@@ -35,6 +35,7 @@ Public Class frm_Validationsumlist
         If FrmType = "CASH" Then
             Me.Text = "Cash flow Statement - Error List"
         ElseIf FrmType = "P&L" Then
+            Me.Text = "Profit and Loss Statement - Error List"
         ElseIf FrmType = "BEG" Then
             Me.Text = "Balance Sheet - Error List"
         Else
