@@ -60,7 +60,7 @@ Partial Class frm_VariableFormatSetting
         Me.GradientPanel1.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
         Me.GradientPanel1.Location = New System.Drawing.Point(0, 0)
         Me.GradientPanel1.Name = "GradientPanel1"
-        Me.GradientPanel1.Size = New System.Drawing.Size(505, 129)
+        Me.GradientPanel1.Size = New System.Drawing.Size(505, 153)
         Me.GradientPanel1.TabIndex = 0
         '
         'GroupBox1
@@ -73,7 +73,7 @@ Partial Class frm_VariableFormatSetting
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Location = New System.Drawing.Point(7, 11)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(485, 84)
+        Me.GroupBox1.Size = New System.Drawing.Size(485, 108)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
@@ -189,7 +189,7 @@ Partial Class frm_VariableFormatSetting
         '
         Me.btn_Close.Image = Global.NORROTIA.My.Resources.Resources.close
         Me.btn_Close.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Close.Location = New System.Drawing.Point(245, 101)
+        Me.btn_Close.Location = New System.Drawing.Point(245, 125)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(120, 23)
         Me.btn_Close.TabIndex = 1
@@ -214,7 +214,7 @@ Partial Class frm_VariableFormatSetting
         Me.btn_Save.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btn_Save.Image = Global.NORROTIA.My.Resources.Resources.save
         Me.btn_Save.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btn_Save.Location = New System.Drawing.Point(119, 101)
+        Me.btn_Save.Location = New System.Drawing.Point(119, 125)
         Me.btn_Save.Name = "btn_Save"
         Me.btn_Save.Size = New System.Drawing.Size(120, 23)
         Me.btn_Save.TabIndex = 0
@@ -237,7 +237,7 @@ Partial Class frm_VariableFormatSetting
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(505, 129)
+        Me.ClientSize = New System.Drawing.Size(505, 153)
         Me.Controls.Add(Me.GradientPanel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.KeyPreview = True
