@@ -145,7 +145,7 @@ Partial Class frm_Vedio
         '
         Me.btn_Close.Anchor = System.Windows.Forms.AnchorStyles.Top
         Me.btn_Close.Font = New System.Drawing.Font("Calibri", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btn_Close.Location = New System.Drawing.Point(-629, 52)
+        Me.btn_Close.Location = New System.Drawing.Point(360, 52)
         Me.btn_Close.Name = "btn_Close"
         Me.btn_Close.Size = New System.Drawing.Size(125, 23)
         Me.btn_Close.TabIndex = 0
