@@ -143,15 +143,12 @@ Public Class frm_Vedio
 
     End Sub
     ''' <summary>
-    ''' The PDF path goes to the player exactly as the videos do, behind the same existence check.
+    ''' The PDF opens in the system's default viewer, behind the same existence check as the videos.
     ''' </summary>
     Private Sub btn_GeneralPdf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_GeneralPdf.Click
         Try
             If (IO.File.Exists(Application.StartupPath & "\Vedio\Mm\General.pdf")) Then
-                AxWindowsMediaPlayer1.URL = Application.StartupPath & "\Vedio\Mm\General.pdf"
-                AxWindowsMediaPlayer1.fullScreen = False
-                AxWindowsMediaPlayer1.stretchToFit = False
-                AxWindowsMediaPlayer1.Ctlcontrols.play()
+                System.Diagnostics.Process.Start(Application.StartupPath & "\Vedio\Mm\General.pdf")
             Else
                 Dim rslt As DialogResult = MessageBox.Show("File Not Found")
             End If
@@ -199,10 +196,7 @@ Public Class frm_Vedio
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
             If (IO.File.Exists(Application.StartupPath & "\HelpFile\ApplicationForm.pdf")) Then
-                AxWindowsMediaPlayer1.URL = Application.StartupPath & "\HelpFile\ApplicationForm.pdf"
-                AxWindowsMediaPlayer1.fullScreen = False
-                AxWindowsMediaPlayer1.stretchToFit = False
-                AxWindowsMediaPlayer1.Ctlcontrols.play()
+                System.Diagnostics.Process.Start(Application.StartupPath & "\HelpFile\ApplicationForm.pdf")
             Else
                 Dim rslt As DialogResult = MessageBox.Show("File Not Found")
             End If
