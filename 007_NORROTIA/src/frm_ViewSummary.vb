@@ -150,17 +150,23 @@ Public Class frm_ViewSummary
     ''' </summary>
     Private Sub fillform(ByVal templpath As String, ByVal outputpath As String, ByVal xmlpath As String)
         Dim pdfReader As New iTextSharp.text.pdf.PdfReader(templpath)
-        ' The final True opens the stamper in append mode, and Nothing as the version keeps the
-        ' template's PDF version; the FileStream is owned by the stamper and closed along with it.
-        Dim pdfStamper As New iTextSharp.text.pdf.PdfStamper(pdfReader, New IO.FileStream(outputpath, IO.FileMode.Create), Nothing, True)
-        Dim pdfFormFields As iTextSharp.text.pdf.AcroFields = pdfStamper.AcroFields
-        'fill form fields
-        Dim s As iTextSharp.text.pdf.XfaForm = pdfFormFields.Xfa
-        s.FillXfaForm(xmlpath)
-        pdfStamper.FormFlattening = True
-        ' true sets the form non-editable
-        pdfStamper.Close()
-        pdfReader.Close()
+        Dim outStream As IO.FileStream = Nothing
+        Try
+            outStream = New IO.FileStream(outputpath, IO.FileMode.Create)
+            ' The final True opens the stamper in append mode, and Nothing as the version keeps the
+            ' template's PDF version; the FileStream is owned by the stamper and closed along with it.
+            Dim pdfStamper As New iTextSharp.text.pdf.PdfStamper(pdfReader, outStream, Nothing, True)
+            Dim pdfFormFields As iTextSharp.text.pdf.AcroFields = pdfStamper.AcroFields
+            'fill form fields
+            Dim s As iTextSharp.text.pdf.XfaForm = pdfFormFields.Xfa
+            s.FillXfaForm(xmlpath)
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+            pdfStamper.FormFlattening = False
+            pdfStamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            pdfReader.Close()
+        End Try
     End Sub
     Private Sub embeddedfiles(ByVal templpath As String)
 
@@ -245,8 +251,8 @@ Public Class frm_ViewSummary
         Dim destinationsrouce As String = ""
 
         Try
-            ' Any failure while deleting, copying or loading is swallowed, which leaves tree
-            ' empty; the steps below still run on that empty tree.
+            ' Any failure while deleting, copying or loading is shown to the user and no report
+            ' is built.
             If IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\SummaryReport.rtf") = True Then
                 IO.File.Delete(System.Windows.Forms.Application.StartupPath & "\SummaryReport.rtf")
             End If
@@ -260,7 +266,8 @@ Public Class frm_ViewSummary
             tree.LoadRtfFile(destinationsrouce)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         '' this table heading should be changed for enduser
@@ -281,12 +288,12 @@ Public Class frm_ViewSummary
                 ' The first node seen for a given item 2 value is added to the hashtable with 0;
                 ' each later node with that value increments its count.
                 If DictDataSrcColles(objDataSource(2)) IsNot Nothing Then
-                    CountofNode = CType(DictDataSrcColles(objDataSource(1)), Integer)
+                    CountofNode = CType(DictDataSrcColles(objDataSource(2)), Integer)
                     DictDataSrcColles(objDataSource(2)) = CountofNode + 1
-                    CountofNode = CType(DictDataSrcColles(objDataSource(3)), Integer)
+                    CountofNode = CType(DictDataSrcColles(objDataSource(2)), Integer)
                 Else
                     DictDataSrcColles.Add(objDataSource(2), 0)
-                    CountofNode = CType(DictDataSrcColles(objDataSource(3)), Integer)
+                    CountofNode = CType(DictDataSrcColles(objDataSource(2)), Integer)
                 End If
                 ' Tags are compared after Trim; pageHeading gets AY_PeriodCy.
                 If objDataSource(0).Trim = "pageHeading" Then
