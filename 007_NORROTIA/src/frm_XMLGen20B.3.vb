@@ -138,6 +138,10 @@ Partial Public Class frm_XMLGen20B
     ''' </summary>
     Private Sub p_UpdateDataTables(sender As Object, e As EventArgs) Handles dgrid22A.EditingControlShowing, dgrid22A.CellValueChanged, _
             dgrid20A.KeyDown, dgrid22B.CurrentCellDirtyStateChanged, bgwLoad.DoWork
+        If dgrid22A.InvokeRequired Then
+            dgrid22A.Invoke(New Action(Sub() p_UpdateDataTables(sender, e)))
+            Return
+        End If
         If dgrid22A.IsCurrentCellDirty Then
             ' Committing right away sends checkbox and combo edits to the cell value without
             ' waiting for focus to leave the cell, which raises CellValueChanged.
