@@ -771,16 +771,21 @@ Public Class frm_constentdir12
                         AddInBookmark("FMARS_DirectorName2", value)
                     End If
                     If cmb.Tag = "FMARS_DirectorName" Then
-                        If CLS.IfDbNull(cmb.SelectedIndex).Trim.Length > 0 Then
+                        If cmb.SelectedIndex >= 0 Then
                             AddInBookmark("FMARS_DirectorPK", cmb.ItemData(cmb.SelectedIndex))
                             ' Director detail is fetched using the selected row's signauth entry
                             ' and CNCODE. The lines after it read row 0 of directordetail, so at
                             ' least one row must come back.
                             GetDirectorDetail = objDirector.Getdetail(CInt(cmb.ItemData1(cmb.SelectedIndex)), CNCODE)
                             AddInBookmark("FMARS_DOB", CLS.IfDbNullValue(GetDirectorDetail.Tables("directordetail").Rows(0)("DOB"), "").ToString.Trim)
-                            ' CInt needs the Designation column to hold integer text; an empty
-                            ' value throws here, and nothing in this handler catches it.
-                            AddInBookmark("FMARS_Designation", GetDesignationName(CInt(CLS.IfDbNullValue(GetDirectorDetail.Tables("directordetail").Rows(0)("Designation"), "").ToString.Trim)))
+                            ' The Designation column must hold integer text to be looked up; an
+                            ' empty or non-integer value leaves the designation bookmark empty.
+                            Dim desigPk As Integer
+                            If Integer.TryParse(CLS.IfDbNullValue(GetDirectorDetail.Tables("directordetail").Rows(0)("Designation"), "").ToString.Trim, desigPk) Then
+                                AddInBookmark("FMARS_Designation", GetDesignationName(desigPk))
+                            Else
+                                AddInBookmark("FMARS_Designation", "")
+                            End If
                             AddInBookmark("FMARS_Nationality", GetName(CStr(CLS.IfDbNullValue(GetDirectorDetail.Tables("directordetail").Rows(0)("Nationality"), ""))))
                             ' Only the appointment date goes through NumberToDate. DOB and
                             ' cessation are copied as their text.
@@ -920,8 +925,8 @@ Public Class frm_constentdir12
     End Sub
     ''' <summary>
     ''' Takes the path of the filled RTF. The Word option copies it under the user's chosen name and
-    ''' opens it with the system's file association. The PDF option converts it first. Errors are
-    ''' swallowed, so a failed copy or conversion ends quietly.
+    ''' opens it with the system's file association. The PDF option converts it first. A failed
+    ''' copy shows its error message, and a failed conversion ends quietly.
     ''' </summary>
     Public Sub printdacument(ByVal tempdocfile As String)
         ' 1 use ms word 
@@ -939,6 +944,7 @@ Public Class frm_constentdir12
                     File.Copy(tempdocfile, SMword.FileName, True)
                     Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(SMword.FileName)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 End Try
 
