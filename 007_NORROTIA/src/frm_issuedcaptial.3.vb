@@ -136,9 +136,9 @@ Partial Public Class frm_issuedcaptial
 
                 Case ACTGLOBAL.lvwSelectedItem
                     ResetCapitalCtrls()
-                    ' Reads the third column of the selected row, because SubItems(0) is the
+                    ' Reads the allotment id from the first column, SubItems(0), which is the
                     ' item's own text. A row must be selected, or SelectedItems(0) throws.
-                    Isscap_masterid = CheckNull(lvwshrsdetails.SelectedItems(0).SubItems(2).Text, "0")
+                    Isscap_masterid = CheckNull(lvwshrsdetails.SelectedItems(0).SubItems(0).Text, "0")
                     If Isscap_masterid > NULLid Then
                         FillFormCtrlBt_masterid(Isscap_masterid)
                         ' Allotment totals and increase/decrease data are loaded only when an
