@@ -122,13 +122,13 @@ Public Class frm_multi_import
                     objClsImportMGT7.ImportBalanceSheet(DocXML, m_result)
                     objClsImportMGT7 = Nothing
                 ElseIf GetDataXML("fi:class") = "FORM_MGT_7_3" Then
-                    objImportNewPdf = New ImportNewPdf
-                    objImportNewPdf.ImportNewFormAoc_4(DocXML, m_result)
-                    objImportNewPdf = Nothing
-                ElseIf GetDataXML("fi:class") = "dba_AuditorReport{http://rubexbrl.com/2018-12-31}" Then
                     objImportNewMGT7 = New ClsImportNewMGT7
                     objImportNewMGT7.ImportNewMGT7(DocXML, m_result)
                     objImportNewMGT7 = Nothing
+                ElseIf GetDataXML("fi:class") = "dba_AuditorReport{http://rubexbrl.com/2018-12-31}" Then
+                    objImportNewPdf = New ImportNewPdf
+                    objImportNewPdf.ImportNewFormAoc_4(DocXML, m_result)
+                    objImportNewPdf = Nothing
                 End If
 
                 ' From here the fourth column holds the result message instead of the path, and
@@ -163,7 +163,7 @@ Public Class frm_multi_import
             Dim objResult As New DialogResult
             objResult = MessageBox.Show("Please check multiform to be imported.", Msg.vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
         ElseIf blnImported Then
-            MessageBox.Show("Import multiform is complete.", Msg.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Import multiform is complete.", Msg.vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             Dim objResult As New DialogResult
             objResult = MessageBox.Show("No multiform succesfully imported.", Msg.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
