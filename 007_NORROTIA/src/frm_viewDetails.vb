@@ -38,9 +38,9 @@ Public Class frm_ViewDetails
     Dim sQuestionId_CurrentYear As Integer
     Dim sQuestionId_PrvYear As Integer
     ''' <summary>
-    ''' Keyed by the grid row index as it was when Fill_Grid ran. The prior table holds the positive
-    ''' ID in that row's Cells(6) and the current table the one in Cells(7); RowsRemoved looks these
-    ''' up to learn which saved records a removed row carried.
+    ''' Keyed by the current grid row index; RowsRemoved shifts the keys down. The prior table holds
+    ''' the positive ID in that row's Cells(6) and the current table the one in Cells(7); RowsRemoved
+    ''' looks these up to learn which saved records a removed row carried.
     ''' </summary>
     Dim SavePrvValue_Htble As Hashtable
     Dim SaveCurValue_Htble As Hashtable
@@ -356,12 +356,12 @@ ByVal CYearNoteId As Integer, ByVal PrevYearNoteId As Integer, ByVal prvYearIndi
                                 If Not CurRowHash.Contains(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")) & "-" & CType(i, String)) Then
                                     CurRowHash.Add(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")) & "-" & CType(i, String), "")
                                     ' A match fills cells 3 and 8 with Val of Value, cell 11 with
-                                    ' FoonNote and cell 4 with ID; Exit For then ends the row
+                                    ' FoonNote and cell 7 with ID; Exit For then ends the row
                                     ' search.
                                     .Cells(3).Value = Val(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Value")))
                                     .Cells(8).Value = Val(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Value")))
                                     .Cells(11).Value = W23ACWebControl.FormUtility.convertNullToEmptyString(row("FoonNote"))
-                                    .Cells(4).Value = W23ACWebControl.FormUtility.convertNullToValue(row("ID"), "0")
+                                    .Cells(7).Value = W23ACWebControl.FormUtility.convertNullToValue(row("ID"), "0")
                                     flag = True
                                     Exit For
                                 End If
@@ -455,19 +455,36 @@ ByVal CYearNoteId As Integer, ByVal PrevYearNoteId As Integer, ByVal prvYearIndi
     End Sub
 
     ''' <summary>
-    ''' Records the saved IDs of a user-removed row, looked up by its index. Events with a RowCount
-    ''' of 0, and removals made during Fill_Grid, are ignored.
+    ''' Records the saved IDs of the user-removed rows, looked up by their index, then moves the keys
+    ''' of the rows below up by the number removed. Events with a RowCount of 0, and removals made
+    ''' during Fill_Grid, are ignored.
     ''' </summary>
     Private Sub dgv_Detail_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgv_Detail.RowsRemoved
         If Not IrrConfirm Then
             If e.RowCount > 0 Then
-                If SavePrvValue_Htble.Contains(e.RowIndex) Then
-                    DeletedPrvValue_Arr.Add(SavePrvValue_Htble(e.RowIndex))
-                End If
-                If SaveCurValue_Htble.Contains(e.RowIndex) Then
-                    Dim ttemp As Integer = DeletedCurValue_Arr.Add(SaveCurValue_Htble(e.RowIndex))
-                End If
+                For r As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+                    If SavePrvValue_Htble.Contains(r) Then
+                        DeletedPrvValue_Arr.Add(SavePrvValue_Htble(r))
+                    End If
+                    If SaveCurValue_Htble.Contains(r) Then
+                        Dim ttemp As Integer = DeletedCurValue_Arr.Add(SaveCurValue_Htble(r))
+                    End If
+                Next
+                SavePrvValue_Htble = ShiftRowKeys(SavePrvValue_Htble, e.RowIndex, e.RowCount)
+                SaveCurValue_Htble = ShiftRowKeys(SaveCurValue_Htble, e.RowIndex, e.RowCount)
             End If
         End If
     End Sub
+
+    Private Function ShiftRowKeys(ByVal tbl As Hashtable, ByVal removedAt As Integer, ByVal removedCount As Integer) As Hashtable
+        Dim shifted As New Hashtable
+        For Each key As Integer In tbl.Keys
+            If key >= removedAt + removedCount Then
+                shifted.Add(key - removedCount, tbl(key))
+            ElseIf key < removedAt Then
+                shifted.Add(key, tbl(key))
+            End If
+        Next
+        Return shifted
+    End Function
 End Class
