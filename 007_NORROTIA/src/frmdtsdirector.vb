@@ -332,15 +332,18 @@ Partial Public Class frmdtsdirector
 
                 objWaitform = New frm_wait
                 objWaitform.Show()
-                ' Lets the wait form paint before the save call blocks the UI thread.
-                System.Windows.Forms.Application.DoEvents()
-                Call Adddirectordetails()
+                Try
+                    ' Lets the wait form paint before the save call blocks the UI thread.
+                    System.Windows.Forms.Application.DoEvents()
+                    Call Adddirectordetails()
 
-                Call Clear()
+                    Call Clear()
 
 
-                System.Windows.Forms.Application.DoEvents()
-                objWaitform.Close()
+                    System.Windows.Forms.Application.DoEvents()
+                Finally
+                    objWaitform.Close()
+                End Try
 
             Else
 
@@ -357,11 +360,11 @@ Partial Public Class frmdtsdirector
 
         ' The selected director's version key becomes MasteId, taken from the same index in
         ' ItemData as the visible name.
-        If CmbdirName.SelectedIndex >= NODATA Then objForm.Data_durPsntAdd.MasteId = CLng(CmbdirName.ItemData(CmbdirName.SelectedIndex))
+        If CmbdirName.SelectedIndex >= 0 Then objForm.Data_durPsntAdd.MasteId = CLng(CmbdirName.ItemData(CmbdirName.SelectedIndex))
 
         ' The stored category is the code from ItemData, not the display text, so a value typed
         ' into the editable combo without selecting an item leaves FlagC1 unset here.
-        If cmb_category.SelectedIndex >= NODATA Then objForm.Data_durPsntAdd.FlagC1 = CStr(cmb_category.ItemData(cmb_category.SelectedIndex))
+        If cmb_category.SelectedIndex >= 0 Then objForm.Data_durPsntAdd.FlagC1 = CStr(cmb_category.ItemData(cmb_category.SelectedIndex))
 
         objForm.Data_durPsntAdd.FlagC2 = Txt_Appontee.Text
         objForm.Data_durPsntAdd.Years = CLng(NVL(Text_Years.Text, "0"))
