@@ -20,7 +20,7 @@ Public Class CODEC1
             cs.FlushFinalBlock()
             Return Convert.ToBase64String(ms.ToArray())
         Catch e As Exception
-            Return e.Message
+            Throw
         End Try
     End Function
     Public Shared Function GetDateToNumber(ByVal Date_To_Number As DateTime) As Long
@@ -50,7 +50,7 @@ Public Class CODEC1
             Dim utf8Encoding As System.Text.Encoding = System.Text.Encoding.UTF8
             Return utf8Encoding.GetString(ms.ToArray())
         Catch e As Exception
-            Return e.Message
+            Return String.Empty
         End Try
     End Function
     Public Shared Function Encrypt2(ByVal strText As String, ByVal strEncrKey As String) As String
@@ -67,7 +67,7 @@ Public Class CODEC1
             cs.FlushFinalBlock()
             Return Convert.ToBase64String(ms.ToArray())
         Catch e As Exception
-            Return e.Message
+            Throw
         End Try
     End Function
     Public Shared Function Decrypt2(ByVal strText As String, ByVal sDecrKey As String) As String
@@ -86,7 +86,7 @@ Public Class CODEC1
             Dim utf8Encoding As System.Text.Encoding = System.Text.Encoding.UTF8
             Return utf8Encoding.GetString(ms.ToArray())
         Catch e As Exception
-            Return e.Message
+            Return String.Empty
         End Try
     End Function
 
