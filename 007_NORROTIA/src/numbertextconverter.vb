@@ -122,8 +122,8 @@ Public Class numbertextconverter
 
 	Public Function ConverttoString(ByVal no As Double) As String
 
-		' The method reads its digits back from the Shared field, so a conversion running on
-		' another instance at the same moment can change the digits this one sees.
+		' The method stores its argument in the Shared field but takes its digits from the
+		' argument itself, so other instances converting at the same moment do not change them.
 		number = no
 
 		Dim num As String
@@ -134,10 +134,10 @@ Public Class numbertextconverter
 		Dim k As Int32
 
 		Dim temp As String
-		' The implicit Double-to-String conversion uses the current culture, so 1234.5 becomes
-		' text such as "1234.5" and 500 becomes "500". Values of 1E+15 and above come out in
+		' The integer part is taken before the implicit Double-to-String conversion, so 1234.5
+		' becomes "1234" and 500 becomes "500". Values of 1E+15 and above come out in
 		' exponent form.
-		num = number
+		num = Math.Truncate(no)
 
 		' The method finds the first occurrence of the separator string from A.k.sj(1631). When
 		' the search result differs from the value A.j.re supplies, num keeps k characters
@@ -230,7 +230,7 @@ Public Class numbertextconverter
 		Dim k As Int32
 
 		Dim temp As String
-		num = number
+		num = Math.Truncate(no)
 
 		k = num.IndexOf(A.k.sj(1631))
 		If k <> A.j.re(650528) Then
