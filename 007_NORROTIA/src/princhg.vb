@@ -253,11 +253,11 @@ Public Class princhg
                             End If
                             digisign.Dispose()
                         Catch ex As Exception
-
+                            MessageBox.Show(ex.Message, "Save PDF File", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "Save PDF File", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         End If
