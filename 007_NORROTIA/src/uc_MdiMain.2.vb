@@ -105,6 +105,7 @@ Partial Public Class uc_MdiMain
         ' ShowDialog blocks until the designation dialog closes. The reference is then cleared,
         ' because nothing else in this class keeps the dialog.
         Dim r As DialogResult = frm.ShowDialog
+        frm.Dispose()
         frm = Nothing
         ''----Changes for Designation end---
     End Sub
@@ -571,6 +572,7 @@ Partial Public Class uc_MdiMain
     ''' </summary>
     Private Sub Form8_Menu_Click()
         frmWait = New frm_wait()
+        Try
         frmWait.Show()
         Application.DoEvents()
         Dim ds As DataSet
@@ -595,10 +597,12 @@ Partial Public Class uc_MdiMain
         End If
         obj = Nothing
         ds = Nothing
-        ' The wait form is closed and disposed only after the chosen form is shown. DoEvents then
-        ' lets the screen repaint where the wait form was.
+        Finally
+        ' The wait form is closed and disposed once the chosen form is shown or the open fails.
+        ' DoEvents then lets the screen repaint where the wait form was.
         frmWait.Close()
         frmWait.Dispose()
+        End Try
         Application.DoEvents()
     End Sub
 
