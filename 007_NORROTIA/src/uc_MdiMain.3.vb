@@ -248,6 +248,7 @@ Partial Public Class uc_MdiMain
         waitform.Show()
         System.Windows.Forms.Application.DoEvents()
 
+        Try
         Dim objform23 As New Form23_BLL
         Dim dsform23 As DataSet
         dsform23 = objform23.GetData(CLSCompny.c_CoRegNo, FinYear)
@@ -271,10 +272,12 @@ Partial Public Class uc_MdiMain
             formCollection.Frm_Form23.Show()
         End If
 
+        Finally
         ' The wait form is closed and disposed before the final DoEvents, so its window is gone
         ' before control returns to the menu.
         waitform.Close()
         waitform.Dispose()
+        End Try
         System.Windows.Forms.Application.DoEvents()
     End Sub
     Private Sub FormMGT15_Click(sender As System.Object, e As System.EventArgs) Handles MenuItem_FormMGT15.Click
@@ -351,6 +354,7 @@ Partial Public Class uc_MdiMain
         waitform.Show()
         System.Windows.Forms.Application.DoEvents()
 
+        Try
         Dim objform18 As New Form18_BLL
         Dim dsform18 As DataSet
         dsform18 = objform18.GetData(CLSCompny.c_CoRegNo, CLSCompny.c_CompId)
@@ -382,8 +386,10 @@ Partial Public Class uc_MdiMain
             End If
         End If
 
+        Finally
         waitform.Close()
         waitform.Dispose()
+        End Try
         System.Windows.Forms.Application.DoEvents()
 
     End Sub
@@ -761,6 +767,7 @@ Partial Public Class uc_MdiMain
         Dim frmDeleteSelectFY As New frm_SelectdelFyear
         frmDeleteSelectFY.SendOption()
         Dim result As DialogResult = frmDeleteSelectFY.ShowDialog()
+        frmDeleteSelectFY.Dispose()
         frmDeleteSelectFY = Nothing
     End Sub
 
@@ -774,6 +781,7 @@ Partial Public Class uc_MdiMain
         Dim selectCipro As New Frm_Period
         selectCipro.SendOption(General.SetFinancialPeriod)
         Dim result As DialogResult = selectCipro.ShowDialog()
+        selectCipro.Dispose()
         selectCipro = Nothing
         Dim objGeneIn As New GeneralInfo_BLL
         Dim dtFYear As DataSet
