@@ -25,6 +25,7 @@ Partial Public Class uc_MdiMain
             ' same as the two-step form in the other handlers.
             Process.Start(W2_ETRADE_INVESTER)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -40,6 +41,7 @@ Partial Public Class uc_MdiMain
             Dim r As Boolean = P.Start()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -52,6 +54,7 @@ Partial Public Class uc_MdiMain
             P.Start()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
@@ -64,6 +67,7 @@ Partial Public Class uc_MdiMain
             P.Start()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
