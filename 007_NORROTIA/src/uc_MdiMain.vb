@@ -292,7 +292,7 @@ Partial Public Class uc_MdiMain
         Me.btBusinessC.StyleKey = "vSplitButtonPanel"
         ' TabIndex orders only siblings. Among Panel1's children the tab order runs btViewReport
         ' (57), btBusinessC (60), btEquity (61), btCashFl (62), btSubmission (63), btValidation
-        ' (64), btXBRLSetting (65).
+        ' (64), btXBRLSetting (65), btPeriodDates (67).
         Me.btBusinessC.TabIndex = 60
         Me.btBusinessC.Text = "vSplitButton1"
         Me.btBusinessC.UseVisualStyleBackColor = False
@@ -1095,7 +1095,7 @@ Partial Public Class uc_MdiMain
         ' panel's height follows the control, the image is resized and may leave empty bands at
         ' the sides or at the top and bottom.
         Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        ' The seven section buttons become Panel1's children. The order of these Add calls sets
+        ' The eight section buttons become Panel1's children. The order of these Add calls sets
         ' their index in Panel1.Controls and with it their z-order: the earliest added is drawn on
         ' top wherever bounds overlap.
         Me.Panel1.Controls.Add(Me.btBusinessC)
@@ -1105,6 +1105,7 @@ Partial Public Class uc_MdiMain
         Me.Panel1.Controls.Add(Me.btXBRLSetting)
         Me.Panel1.Controls.Add(Me.btValidation)
         Me.Panel1.Controls.Add(Me.btSubmission)
+        Me.Panel1.Controls.Add(Me.btPeriodDates)
         ' Docked left, the panel keeps its 90-pixel width and always takes the full height of this
         ' control. That height change is what the section buttons' top-and-bottom anchors respond
         ' to when the host resizes the control.
