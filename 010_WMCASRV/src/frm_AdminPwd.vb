@@ -75,6 +75,9 @@ Public Class frm_AdminPwd
                             Me.Close()
                             Application.DoEvents()
                             AppSession.Connect()
+                        Else
+                            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                            Me.Close()
                         End If
                     Else
                         PasswordTextBox.Text = ""
