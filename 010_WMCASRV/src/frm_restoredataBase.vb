@@ -125,7 +125,7 @@ Public Class frm_restoredataBase
                 For Each DRow In dts_layer.Tables(0).Rows
                     lvw_list_item = LvwList.Items.Add(AppLogger.CleanString(DRow.Item(KEY_SELECT_CASE_1), ""))
                     lvw_list_item.SubItems.Add(AppLogger.CleanString(DRow.Item(KEY_SELECT_CASE_4), ""))
-                    lvw_list_item.SubItems.Add(DRow.Item(KEY_SELECT_CASE_6))
+                    lvw_list_item.SubItems.Add(AppLogger.CleanString(DRow.Item(KEY_SELECT_CASE_6), ""))
                 Next
             End If
         End If
@@ -190,11 +190,13 @@ Public Class frm_restoredataBase
             '#################################################
             Try
                 ' The backup is copied to the fixed name Backup.cda, overwriting any earlier copy,
-                ' so the unzip step always reads the same path. A failed copy only shows its
-                ' message, and the unzip then works on whatever Backup.cda already exists.
+                ' so the unzip step always reads the same path. A failed copy shows its
+                ' message, empties the backup list and nothing is unpacked.
                 System.IO.File.Copy(str_ConpressFile, System.Windows.Forms.Application.StartupPath & "\Backup.cda", True)
             Catch ex As Exception
                 MessageBox.Show(ex.Message.ToString)
+                Me.LvwFileToRestore.Items.Clear()
+                Exit Sub
             End Try
 
             '#################################################
@@ -230,6 +232,7 @@ Public Class frm_restoredataBase
                             ' KEY_SELECT_CASE_3 value; for a value of 5 the filter is
                             ' "A23AC_ID_COMPANY=5". Only the first match, dr_child(0), is used.
                             dr_child = dts_Assessee.Tables(TABLE_LOGIN).Select("A23AC_ID_COMPANY=" & dr_par(KEY_SELECT_CASE_3))
+                            If dr_child.Length = 0 Then Continue For
                             ObjlistItemNew = Me.LvwFileToRestore.Items.Add(AppLogger.CleanString(dr_par.Item(KEY_SELECT_CASE_1), ""))
                             ObjlistItemNew.SubItems.Add(AppLogger.CleanString(dr_child(0).Item(KEY_SELECT_CASE_4), ""))
                             ObjlistItemNew.SubItems.Add(AppLogger.CleanString(dr_child(0).Item(KEY_SELECT_CASE_7_VALUE), ""))
@@ -248,7 +251,7 @@ Public Class frm_restoredataBase
                 '#################################################
                 '# Remark  Old Version Step Error
                 '##############################################
-                DALC = New W23ACDALC.BackupRestore_DALC(TEMP_DATA_BACKUP)
+                DALC = New W23ACDALC.BackupRestore_DALC(System.Windows.Forms.Application.StartupPath & TEMP_DATA_BACKUP)
                 ' Used when DATA_BACKUP is absent: rows come straight from the first table of the
                 ' assessee data, with no XML login file.
                 Me.dts_Assessee = DALC.GetTempDataAssessee
@@ -314,6 +317,7 @@ Public Class frm_restoredataBase
         If LvwFileToRestore.CheckedItems.Count > 0 Then
             For Each lvw_item As ListViewItem In LvwFileToRestore.CheckedItems
                 DALC = New BackupRestore_DALC
+                arr_extract.Clear()
                 LoginCheck = False
                 ' Column 0 is the hidden id; an empty id becomes 0 through the "0" default.
                 PositionAssessee = CInt(AppLogger.CleanString(lvw_item.SubItems(0).Text, "0"))
@@ -387,6 +391,7 @@ Public Class frm_restoredataBase
                 End If
                 ' Each row is unchecked once it is handled, including rows the user declined.
                 lvw_item.Checked = False
+                DALC.Dispose()
             Next
             ' Removes the unpacked folder once all checked rows are done.
             System.IO.Directory.Delete(System.Windows.Forms.Application.StartupPath & CURRENT_PATH, True)
