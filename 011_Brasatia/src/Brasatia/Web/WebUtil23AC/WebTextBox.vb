@@ -392,8 +392,8 @@ Public Property OnLeftRightMoveFocus() As Boolean
         End Set
     End Property
     ''' <summary>
-    ''' Applied to BackColor right away. The Leave handler restores BackColorS instead, so this
-    ''' color lasts only until the next Leave.
+    ''' Applied to BackColor right away and again by the Leave handler, except on read-only boxes,
+    ''' which keep BackColorS.
     ''' </summary>
     <Category("BrasaTia Modifications"), _
   Description("Determines the BackColor of the Control When Control Lost Focus")> _
@@ -473,17 +473,17 @@ Public Property OnLeftRightMoveFocus() As Boolean
     End Sub
 
     ''' <summary>
-    ''' A single character, the start of a new search, clears the list selection without re-casing.
+    ''' Outside list-search mode, a single character clears the list selection without re-casing.
     ''' From two characters on, the whole text is re-cased. The caret is saved first and restored
     ''' afterwards, because assigning Text moves it.
     ''' </summary>
     Private Sub WebTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TextChanged
         If ApplyFormatting = True Then Exit Sub
-        If Len(Me.Text) = 1 Then
+        If Len(Me.Text) = 1 And (BackCommaOEnter = True Or RightLeftLater = True) Then
             Me.ClrListViewSelection()
         End If
         If Len(Me.Text) > 1 Then
-            If Me.SelectionStart >= 1 Then shrtIndex = Me.SelectionStart
+            shrtIndex = Me.SelectionStart
 
 
             ApplyFormatting = True
@@ -573,7 +573,7 @@ Public Property OnLeftRightMoveFocus() As Boolean
                     ' selected text it would replace. For example, with Max 100, text "10" and the
                     ' caret at the end, '5' gives 105 and is rejected.
                     If Val(Me.Text.Insert(Me.SelectionStart, e.KeyChar)) > dblMax Then e.Handled = True
-                    If Val(Me.Text.Insert(Me.SelectionStart, e.KeyChar)) < dblMin Then e.Handled = True
+                    If Val(Me.Text.Insert(Me.SelectionStart, e.KeyChar)) < Math.Min(dblMin, 0) Then e.Handled = True
                 End If
                 ' A point is rejected when DecimalPlace is 0, when a point already exists, or when
                 ' more than DecimalPlace characters would follow it. For text "12345" with 2
@@ -593,7 +593,7 @@ Public Property OnLeftRightMoveFocus() As Boolean
                 ElseIf InStr(Me.Text, ".") > 0 Then
                     strNumericData = Split(Me.Text, ".")
                     If Len(strNumericData(1)) >= shrtDecimalPlaces Then
-                        If Me.SelectionStart > Len(Me.Text) - shrtDecimalPlaces Then
+                        If Me.SelectionStart >= Len(Me.Text) - shrtDecimalPlaces Then
                             e.Handled = True
                         End If
                     End If
@@ -707,29 +707,29 @@ Public Property OnLeftRightMoveFocus() As Boolean
 
 
         ' Each operator key, including the main-keyboard plus, minus and question keys, passes its
-        ' symbol and the current text to frmCalculator.dispalyCal and puts the result in the box.
+        ' symbol and the Val of the current text to frmCalculator.dispalyCal and puts the result in the box.
         ' e.Handled here does not stop the KeyPress event for the same key.
         If e.KeyCode = Keys.Add Or e.KeyCode = Keys.Oemplus Then
-            Me.Text = frmCalculator.dispalyCal("+"c, Me.Text, True)
+            Me.Text = frmCalculator.dispalyCal("+"c, CDec(Val(Me.Text)), True)
             e.Handled = True
             Exit Sub
         ElseIf e.KeyCode = Keys.Subtract Or e.KeyCode = Keys.OemMinus Then
-            Me.Text = frmCalculator.dispalyCal("-"c, Me.Text, True)
+            Me.Text = frmCalculator.dispalyCal("-"c, CDec(Val(Me.Text)), True)
             e.Handled = True
             Exit Sub
         ElseIf e.KeyCode = Keys.Multiply Then
-            Me.Text = frmCalculator.dispalyCal("*"c, Me.Text, True)
+            Me.Text = frmCalculator.dispalyCal("*"c, CDec(Val(Me.Text)), True)
             e.Handled = True
             Exit Sub
         ElseIf e.KeyCode = Keys.Divide Or e.KeyCode = Keys.OemQuestion Then
-            Me.Text = frmCalculator.dispalyCal("/"c, Me.Text, True)
+            Me.Text = frmCalculator.dispalyCal("/"c, CDec(Val(Me.Text)), True)
             e.Handled = True
             Exit Sub
         End If
 
     End Sub
     ''' <summary>
-    ''' BackColorS is the color restored on Leave and MouseDown and forced on read-only boxes.
+    ''' BackColorS is the color forced on read-only boxes, including on Leave and MouseDown.
     ''' Setting it here also applies it at once.
     ''' </summary>
     Public Property Backcolor1() As Color
@@ -745,22 +745,24 @@ Public Property OnLeftRightMoveFocus() As Boolean
     Private Sub WebTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
         m_BaloonToolTip.Destroy()
 
-        ' Currency symbols and thousands separators are removed on exit, so "$1,250.00" becomes
-        ' "1250.00". Each assignment raises TextChanged, which re-cases the text.
-        Me.Text = Replace(Me.Text, "$", "")
+        ' In numeric mode, currency symbols and thousands separators are removed on exit, so
+        ' "$1,250.00" becomes "1250.00". Each assignment raises TextChanged, which re-cases the text.
+        If boolNumericOnly = True Or StringCaseO = WebString.StringCase.StringCaseNumeric Then
+            Me.Text = Replace(Me.Text, "$", "")
 
-        Me.Text = Replace(Me.Text, ",", "")
-        Me.BackColor = BackColorS
+            Me.Text = Replace(Me.Text, ",", "")
+        End If
+        If Me.ReadOnly = True Then Me.BackColor = BackColorS Else Me.BackColor = LLeave
         Me.ForeColor = LeaveFore
         StringEventCaled = True
     End Sub
     Dim BackColorS As Color = Color.White
     ''' <summary>
-    ''' A click hides any tooltip and applies BackColorS rather than EnterColor.
+    ''' A click hides any tooltip and applies EnterColor, or BackColorS on a read-only box.
     ''' </summary>
     Private Sub WebTextBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         m_BaloonToolTip.Destroy()
-        Me.BackColor = BackColorS
+        If Me.ReadOnly = True Then Me.BackColor = BackColorS Else Me.BackColor = LEnter
         Me.ForeColor = EnterFore
     End Sub
 
@@ -800,6 +802,7 @@ Public Property OnLeftRightMoveFocus() As Boolean
 
 
             For i = 0 To Me.ListView.Items.Count - 1
+                If Me.ListView.Items.Item(i).SubItems.Count <= ColMoveO Then Continue For
 
                 If SearchLeftOnly = True Then
                     If UCase(Strings.Left(Me.ListView.Items.Item(i).SubItems(ColMoveO).Text, Len(SearchString))) = UCase(SearchString) Then
@@ -873,7 +876,7 @@ Public Property OnLeftRightMoveFocus() As Boolean
             End If
             If ColMoveO = 0 Then
                 Me.Text = LsViewMain.SelectedItems.Item(0).Text
-            Else
+            ElseIf LsViewMain.SelectedItems.Item(0).SubItems.Count > ColMoveO Then
                 Me.Text = LsViewMain.SelectedItems.Item(0).SubItems(ColMoveO).Text
             End If
             Me.SelectionStart = Me.Text.Length
