@@ -18,7 +18,9 @@ Public Class webtooltip
                              Optional ByVal _Duration As Integer = 2000, _
                              Optional ByVal _TipIcon As ToolTipIcon = ToolTipIcon.Info)
 
+        If last_tooltip IsNot Nothing Then last_tooltip.Dispose()
         Dim my_tooltip As New System.Windows.Forms.ToolTip
+        last_tooltip = my_tooltip
 
         With my_tooltip
             .IsBalloon = True
@@ -38,11 +40,14 @@ Public Class webtooltip
     End Sub
 
     Private disposed As Boolean = False 'To detect redundant calls
+    Private last_tooltip As System.Windows.Forms.ToolTip
 
     ' This code added by Visual Basic to correctly implement the disposable pattern.
     Protected Overridable Overloads Sub Dispose(ByVal disposing As Boolean)
         If Not Me.disposed Then
             If disposing Then
+                If last_tooltip IsNot Nothing Then last_tooltip.Dispose()
+                last_tooltip = Nothing
             End If
         End If
         Me.disposed = True
