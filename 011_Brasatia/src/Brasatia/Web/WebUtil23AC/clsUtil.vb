@@ -6,23 +6,23 @@ Imports System.Security.Cryptography
 
 Namespace Brasatia.Web.WebUtil23AC
 Public Class clsUtil
-    <DllImport("kernel32")> Private Shared Function LoadLibrary(ByVal X As String) As Integer
+    <DllImport("kernel32")> Private Shared Function LoadLibrary(ByVal X As String) As IntPtr
     End Function
 
-    <DllImport("kernel32")> Private Shared Function FreeLibrary(ByVal X As Integer) As Boolean
+    <DllImport("kernel32")> Private Shared Function FreeLibrary(ByVal X As IntPtr) As Boolean
     End Function
 
     ''' <summary>
-    ''' Calls FreeLibrary on the stored handle again and again, stopping at the first call that
-    ''' returns False; each successful call drops one load reference on that module.
+    ''' Calls FreeLibrary once on the stored handle; a successful call drops the one load
+    ''' reference taken by LoadHDisk on that module.
     ''' </summary>
     Public Shared Sub FreeHDisk()
         ' Gestión para cerrar el diálogo de insertar disco
         ' ya que a veces se queda cargado el puñetero
 
-        Do While FreeLibrary(Instancia)
+        If FreeLibrary(Instancia) Then
             aux = True
-        Loop
+        End If
 
     End Sub
 
@@ -38,7 +38,7 @@ Public Class clsUtil
         FreeHDisk()
     End Sub
 
-    Private Shared Instancia As Integer
+    Private Shared Instancia As IntPtr
 
     Private Shared aux As Boolean
 
