@@ -77,8 +77,8 @@ Partial Public Class frmCalculator
         calculator.KeyPreview = True
         calculator.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
         calculator.StartPosition = FormStartPosition.CenterScreen
-        ' The Decimal is converted implicitly to text, so the default value shows as "0".
-        calculator.txtData.Text = value
+        ' The Decimal is converted to text with "." as the separator, so the default value shows as "0".
+        calculator.txtData.Text = value.ToString(System.Globalization.CultureInfo.InvariantCulture)
         calculator.ShowDialog()
         Return sValue
     End Function
@@ -116,7 +116,7 @@ Partial Public Class frmCalculator
             AddDigit("6"c)
         ElseIf eventArgs.KeyCode = System.Windows.Forms.Keys.D7 OrElse eventArgs.KeyCode = System.Windows.Forms.Keys.NumPad7 Then
             AddDigit("7"c)
-        ElseIf eventArgs.KeyCode = System.Windows.Forms.Keys.D8 OrElse eventArgs.KeyCode = System.Windows.Forms.Keys.NumPad8 Then
+        ElseIf (eventArgs.KeyCode = System.Windows.Forms.Keys.D8 AndAlso Not eventArgs.Shift) OrElse eventArgs.KeyCode = System.Windows.Forms.Keys.NumPad8 Then
             AddDigit("8"c)
         ElseIf eventArgs.KeyCode = System.Windows.Forms.Keys.D9 OrElse eventArgs.KeyCode = System.Windows.Forms.Keys.NumPad9 Then
             AddDigit("9"c)
@@ -124,7 +124,7 @@ Partial Public Class frmCalculator
             AddDigit("."c)
         ElseIf eventArgs.KeyCode = System.Windows.Forms.Keys.Escape Then
             ' Cancelling returns the starting value recorded at load, converted to text.
-            sValue = dblSecOpr
+            sValue = dblSecOpr.ToString(System.Globalization.CultureInfo.InvariantCulture)
             Text = "Calculator is closed Press Esc."
             Close()
         ElseIf eventArgs.KeyCode = System.Windows.Forms.Keys.Subtract OrElse (eventArgs.KeyCode = System.Windows.Forms.Keys.OemMinus OrElse eventArgs.Shift AndAlso eventArgs.KeyCode = System.Windows.Forms.Keys.OemMinus) Then
