@@ -377,7 +377,7 @@ namespace WebUtilCs
             PdfConverter x = new PdfConverter();
 
             WebUtilCs.SignPDFNew.frm_PdfConverter y = new SignPDFNew.frm_PdfConverter();
-            y.ShowDialog();
+            y.Dispose();
 
 
             PDFSigner pdfsigner = null;
