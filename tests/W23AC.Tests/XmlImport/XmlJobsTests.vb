@@ -192,6 +192,25 @@ Namespace XmlImport
             Assert.Equal("100", item.Element("Trnovr_Hghst_Contributing_Pro_Srvc").Value)
         End Sub
 
+        <Fact>
+        Public Sub Form23ACAViewCodesButtonIsReachedAndAnswers()
+            ' As its menu item (M6:74) opens it.
+            Dim main As New MdiMain
+            m_UnderTest.Add(main)
+            gg_MdiMain = main
+            Dim frm As New frm_GenerateXML23ACA
+            m_UnderTest.Add(frm)
+            frm.SendOption()
+            frm.Show()
+            Pump()
+            ' The code list button lies on the form at its designed size, and a click on it answers.
+            Dim view = Field(Of Button)(frm, "btn_viewitc_code")
+            AssertPlaced(view)
+            view.PerformClick()
+            Pump(500)
+            Assert.Contains("File does not exist.", m_Messages)
+        End Sub
+
         ' A file of this folder (fixtures ship beside the tests, not with the program).
         Private Shared Function Fixture(ByVal name As String) As String
             Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
