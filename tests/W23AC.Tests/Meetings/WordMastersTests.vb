@@ -90,6 +90,28 @@ Namespace Meetings
         End Sub
 
         <Fact>
+        Public Sub DraftingTemplatePickedWithEnterInTheNameKeepsItsTypeWhenRenamed()
+            Dim f = Shown(New frm_TempMaslist)
+            f.SendOption("DBF")
+            Dim name = Field(Of TextBox)(f, "txt_Name")
+            name.Text = "Notice"
+            Field(Of ComboBox)(f, "cmb_type").SelectedIndex = 1
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim list = Field(Of ListView)(f, "lvw_templist")
+            Assert.Equal({"Note"}, Texts(list, 2))
+            ' Enter in the name box takes the selected template into the form; it is then renamed.
+            list.Items(0).Selected = True
+            Run(f, "txt_Name_KeyDown", name, New KeyEventArgs(Keys.Enter))
+            name.Text = "Agenda"
+            Field(Of Button)(f, "btn_add").PerformClick()
+            Dim again = Shown(New frm_TempMaslist)
+            again.SendOption("DBF")
+            list = Field(Of ListView)(again, "lvw_templist")
+            Assert.Equal({"Agenda"}, Texts(list, 1))
+            Assert.Equal({"Note"}, Texts(list, 2))
+        End Sub
+
+        <Fact>
         Public Sub MinutesListsTemplateTypesSavesRefusesDuplicateUpdatesAndDeletes()
             Dim host = Shown(New frmWrdAutomation)
             host.SendOption(0)
