@@ -310,6 +310,50 @@ Namespace Utilities
             Assert.Equal(New System.Security.Cryptography.X509Certificates.X509Certificate2(file, "secret").NotAfter.ToShortDateString(), rows(0).SubItems(3).Text)
         End Sub
 
+        ' A self-signed certificate whose subject is only "O=Acme Private Limited, CN=Acme Signer" (no country),
+        ' so the organisation is the last part of the name as .NET writes it; password "secret".
+        Private Const PfxNoCountry As String =
+                "MIIGQQIBAzCCBgcGCSqGSIb3DQEHAaCCBfgEggX0MIIF8DCCAu8GCSqGSIb3DQEHBqCCAuAwggLcAgEAMIIC1QYJKoZIhvcNAQcB" &
+                "MBwGCiqGSIb3DQEMAQYwDgQIGn/5/+iyNmACAggAgIICqO3bLsR/MMtIiYCaXdKXDICudqFD7l7CXSDNdBxDRCS9YgJQHGmEzKue" &
+                "XBY8b8x7mna5Ctid0EieBOMqiY8BgLwyoepr4OzHEMjHlyzxCiYtr3q/XbXwf0ZEXrXjLVBnMkhCHJcKS8GiITDB6//my3IWp0wv" &
+                "WQkjA6zYLPmmR2Q5wD6gkHdjBQg25/VD+LDi5CGVyYECHIR1XsUTI7yVgUn72A4MBeKVm/ZN0TlGrz3aYibfyfgWOI0Abb1AjXeD" &
+                "GrdVLpBOEhM9pGqWE9xfxI6OsuK/5Sutgyx2gYot2abpe3Ao2Rb0bbyG4cb3nDQm9wkr+x/axF//H9fXzYZzUnrcxwO2ji3cvg9v" &
+                "FXiW/MI7l8zF46Rb7uTm1yCFnY1QVVsTPVAEgyNlSMe+iPwpH+QNTrUhRFLYo9Lb+a2ANON6tD/PwVhAbU6ukfJwLsPx/N1goFy4" &
+                "5MSfu46nNnq4MOV1QaLpBbMYg7W6DvEoujtLtIuEaTHcyfLoaStKDAhExAVRFSQ4Z5QGPsSykeJ72VTGThxGxHGRQgJKzacj9+Pi" &
+                "n4Kyzs2hi7ORnCT/bylk/DSE+zvGzzLlttS2apN24AWuwspSEBuonH9EvmYcicgI80n+lojsBHyzPF2g1sGjBkpF3yHq1KeTy4Pd" &
+                "vlHIDIlUkLQaGEh15ysZgZ5h9ishRQ0CmDnp8jRzECuqwhIifsTWoc5Gz32XE0ZBrEP/F2fVoCd9Or0xb6FGqCSjeml1KjIAj01n" &
+                "URAdFlFRsJMrFB+nfLy9BwQg9N83fSA7qybPASjfkPf4xmwqSeUfocfAJTvTIkm0gq+iMfreNvmD0o8kbviGZE613y3Yzkx2PG9X" &
+                "Yy2jS9oI7ATvPAYlJXuWVBju5rMBUlb3/Tg/RefL3uSWtCYNlCalMIIC+QYJKoZIhvcNAQcBoIIC6gSCAuYwggLiMIIC3gYLKoZI" &
+                "hvcNAQwKAQKgggKmMIICojAcBgoqhkiG9w0BDAEDMA4ECHuhUf+RqRnJAgIIAASCAoD+FJG1h1UW0eynzzWJNC0WIzpCpZiyP8up" &
+                "MuTMkj1lVNSuy6H+DCTb0yauZAEaDPJnMfDlhBGx8RbbeuosEJ0287GN56lSFVFiL62scy3oNWJGXmsP8bMgWlKzCDPouTeOydNt" &
+                "43UeqxKLSOTsUiD1Siq4aKkj5bdMFXfxiJkhxe67PjQrrFguO4R9OGaLE8jOsVX+LiX/fgpX5kj7pFehOP1eH3FlOw+oYJagT6ZP" &
+                "bYNPruYQZKJLUVTJrMiJBtFseVfGCnVWkSSZqnvv0KqFY9Lqso/2x9RBklfvQ7xeCvN2zZvlxPjj7fCxlWMXE4CfCe1zc/qsyNkJ" &
+                "EkFTMVdLB1ByzBbQmzJY9+iut9Az4zOub1I3hzvvmS6oLCg8ZVhds+gvfhwpze6EFReNQxKWVMXNhx4gxojlYkArWAsF+nFOOJ2Q" &
+                "/tt7tPsmuypw7SKCHrmYyArCCQTqe1EiclKE63CLbDkQ9LxJ8rzZ7ROGcvX62S2XJ0Iztf/S2qOIMyq4oQOTaYHTdQ0Wt8mmtpOv" &
+                "qWJ7whk4OP2uziwj5os4IkSPjsqsQ+xz54Eaat4ulAMI0TNMXs0NeWNTO8d6f/HVC3Fc7rRIGiDbEeEcmfQOoRCV3uakW5Bj7jpV" &
+                "3r/A290RxqLrfafgGcjD20KBMVG+DCeNAPu1sZh2QwkDX33wiM7KFS7tweJFbK/+Zlx1wuhCNkPJeaHrOHqTzMKW8GpoRIesiKYW" &
+                "VSqzPesxLPXKlDM21NbLO8fVmqrU5o9wGYgn/V8hwzC6alcN57YvDj2zMEtJv7yt+LCnfg3xmxJ3BjVhVpjpmVS+H/tzFobS+eqN" &
+                "ytentd7/GEPzAVu9hXr7MSUwIwYJKoZIhvcNAQkVMRYEFF2dkvfcZtuP4FuWb74PLaIzJDmxMDEwITAJBgUrDgMCGgUABBSpeUlh" &
+                "aehK4MYuxcTdAvivIEikWwQIpXKXbPQsgkkCAggA"
+
+        <Fact>
+        Public Sub CertificateWithNoCountryInItsSubjectIsImportedUnderItsOrganisation()
+            Dim file As String = Path.Combine(m_Folder, "nocountry.pfx")
+            IO.File.WriteAllBytes(file, Convert.FromBase64String(PfxNoCountry))
+            Dim import = Open(Of frm_OpenDialog)()
+            Field(Of TextBox)(import, "txt_Path").Text = file
+            Field(Of TextBox)(import, "txt_Pwd").Text = "secret"
+            Field(Of Button)(import, "btn_OK").PerformClick()
+            Assert.Equal({"Certificate imported successfully"}, m_Messages.ToArray())
+            Dim list As New frm_CertList
+            m_UnderTest.Add(list)
+            list.SendOption()
+            list.Show()
+            Dim rows = WaitForItems(Field(Of ListView)(list, "list_pfx"))
+            list.Close()
+            Assert.Equal("Acme Private Limited", rows(0).SubItems(1).Text)
+        End Sub
+
         <Fact>
         Public Sub PrintAdt1WritesTheCompanyAndItsAuditorFromTheSavedAdt1()
             ' The company (CIN, registered office) and an auditor with its address, as their masters save them.
