@@ -161,10 +161,12 @@ Public Class frm_ADTRpt
     End Function
 
     ''' <summary>
-    ''' Puts the main form's dock panel back into DockingWindow document style when this window
-    ''' closes; failures are swallowed so closing always completes.
+    ''' Stops handling the shared MousekDown event and puts the main form's dock panel back into
+    ''' DockingWindow document style when this window closes; failures are swallowed so closing
+    ''' always completes.
     ''' </summary>
     Private Sub frm_ADTRpt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler MousekDown, AddressOf PNLDIS_Click
         Try
             If Not CType(objMainForm.tbcDocsCont.DocumentStyle, WeifenLuo.WinFormsUI.DocumentStyles) = WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow Then
                 objMainForm.tbcDocsCont.DocumentStyle = WeifenLuo.WinFormsUI.DocumentStyles.DockingWindow
@@ -941,10 +943,13 @@ Public Class frm_ADTRpt
             If Not htdata Is Nothing Then
                 If htdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
-                    For Each objBookMark As Word.Bookmark In objDoc.Bookmarks
+                    For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
                         If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
                             If (htdata.Contains(objBookMark.Name)) Then
-                                objBookMark.Range.Text = htdata(objBookMark.Name.Trim) & "."
+                                Dim bkName As String = objBookMark.Name
+                                Dim bkRange As Word.Range = objBookMark.Range
+                                bkRange.Text = htdata(bkName.Trim) & "."
+                                objDoc.Bookmarks.Add(bkName, bkRange)
                             End If
                         End If
                     Next
@@ -968,10 +973,13 @@ Public Class frm_ADTRpt
             If Not bookmarkwithdata Is Nothing Then
                 If bookmarkwithdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
-                    For Each objBookMark As Word.Bookmark In objDoc.Bookmarks
+                    For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
                         If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
                             If (bookmarkwithdata.Contains(objBookMark.Name)) Then
-                                objBookMark.Range.Text = bookmarkwithdata(objBookMark.Name.Trim) & "."
+                                Dim bkName As String = objBookMark.Name
+                                Dim bkRange As Word.Range = objBookMark.Range
+                                bkRange.Text = bookmarkwithdata(bkName.Trim) & "."
+                                objDoc.Bookmarks.Add(bkName, bkRange)
                             End If
                         End If
                     Next
@@ -1080,10 +1088,13 @@ Public Class frm_ADTRpt
             If Not htdata Is Nothing Then
                 If htdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
-                    For Each objBookMark As Word.Bookmark In objDoc.Bookmarks
+                    For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
                         If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
                             If (htdata.Contains(objBookMark.Name)) Then
-                                objBookMark.Range.Text = htdata(objBookMark.Name.Trim) & "."
+                                Dim bkName As String = objBookMark.Name
+                                Dim bkRange As Word.Range = objBookMark.Range
+                                bkRange.Text = htdata(bkName.Trim) & "."
+                                objDoc.Bookmarks.Add(bkName, bkRange)
                             End If
                         End If
                     Next
