@@ -384,7 +384,7 @@ Public Class frm_ResolMaster
             __resno_Exception = BrasatiaException.BrasatiaException.getNewObject()
             __resno_BLL = New W23ACBLL.WordUtility_BLL()
             __resno_BLL.Data_ResolutionMas.ID = _resolMasterID
-            __resno_BLL.Data_ResolutionMas.ResName = txt_Name.Text
+            __resno_BLL.Data_ResolutionMas.ResName = txt_Name.Text.Trim
             __resno_BLL.Data_ResolutionMas.TypeMasId = _resol_typeId
             __resno_BLL.Data_ResolutionMas.Flag_N1 = _docid
             __resno_BLL.Data_ResolutionMas.Flag_C1 = txt_heading.Text
