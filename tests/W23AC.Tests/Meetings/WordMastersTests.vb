@@ -31,6 +31,17 @@ Namespace Meetings
         End Sub
 
         <Fact>
+        Public Sub ResolutionTypeTypedWithLeadingSpacesIsStoredTrimmedAndNotTakenTwice()
+            Dim f = Shown(New frm_Resolutiontype)
+            f.SendOption()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "  Board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Field(Of TextBox)(f, "txt_NodeName").Text = "Board"
+            Field(Of Button)(f, "btn_Save").PerformClick()
+            Assert.Equal({"Board"}, Texts(Field(Of ListView)(f, "lvw_templist"), 1))
+        End Sub
+
+        <Fact>
         Public Sub VariableMasterSavesListsRefusesDuplicateAndUpdates()
             Dim f = Shown(New frm_variableMaster)
             f.SendOption()
