@@ -764,7 +764,8 @@ lv:
     ''' Asks where to save the output. Word output is a straight copy of the temp file, opened with
     ''' its default application. PDF output is converted directly when signing is off. With signing
     ''' on it is converted to a temp PDF for frm_PdfSign, which writes the chosen file; that file is
-    ''' opened only if IsProcessdone is set and the file exists. All errors are swallowed.
+    ''' opened only if IsProcessdone is set and the file exists. A failed Word copy shows its error
+    ''' message; other errors are swallowed.
     ''' </summary>
     Sub printdacument(ByVal tempdocfile As String)
         Dim SaveAsFile As New SaveFileDialog
@@ -779,6 +780,7 @@ lv:
                     System.IO.File.Copy(tempdocfile, SaveAsFile.FileName, True)
                     System.Diagnostics.Process.Start(SaveAsFile.FileName)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End Try
             End If
 
