@@ -944,8 +944,8 @@ Public Class frm_ACCADT
     ''' <summary>
     ''' Saves the prepared file where the user picks. The Word choice copies it over any existing
     ''' file and opens it with the associated program. The PDF choice converts it with
-    ''' WebUtilCs.PdfConverter, optionally signed. Cancelling the dialog does nothing, and all
-    ''' errors are ignored.
+    ''' WebUtilCs.PdfConverter, optionally signed. Cancelling the dialog does nothing. A failed Word
+    ''' copy shows its error message; other errors are ignored.
     ''' </summary>
     Public Sub printdacument(ByVal tempdocfile As String)
         Dim Savefile As New SaveFileDialog
@@ -963,6 +963,7 @@ Public Class frm_ACCADT
                     Process.Start(Savefile.FileName)
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, G_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 End Try
 
