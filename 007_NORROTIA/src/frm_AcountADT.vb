@@ -679,7 +679,8 @@ Public Class frm_AcountADT
     ''' <summary>
     ''' The Word choice copies the filled file to the chosen path, overwriting, and opens it with
     ''' the shell's default program. The PDF choice converts it, optionally through the signing
-    ''' dialog. Errors are ignored, so a failure produces no file and no message.
+    ''' dialog. A failed Word copy shows its error message; other errors are ignored, so such a
+    ''' failure produces no file and no message.
     ''' </summary>
     Public Overloads Sub printdacument(ByVal tempdocfile As String)
         Dim file As New SaveFileDialog
@@ -692,6 +693,7 @@ Public Class frm_AcountADT
                     System.IO.File.Copy(tempdocfile, file.FileName, True)
                     Dim pros As System.Diagnostics.Process = System.Diagnostics.Process.Start(file.FileName)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End Try
             End If
         Else
