@@ -736,8 +736,8 @@ Public Class frm_Affdavit
     ''' <summary>
     ''' Word output copies the merged .doc to the chosen path, overwriting it, and opens it in the
     ''' shell. PDF output converts it either straight to the chosen path, or, when signing, to a
-    ''' GUID temp PDF that the signing dialog writes to the chosen path. All errors are swallowed,
-    ''' so a failure simply opens nothing.
+    ''' GUID temp PDF that the signing dialog writes to the chosen path. A failed Word copy shows
+    ''' its error message; other errors are swallowed, so such a failure simply opens nothing.
     ''' </summary>
     Public Sub printdacument(ByVal tempdocfile As String)
         Dim savefile As New SaveFileDialog()
@@ -750,6 +750,7 @@ Public Class frm_Affdavit
                     File.Copy(tempdocfile, savefile.FileName, True)
                     System.Diagnostics.Process.Start(savefile.FileName)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 End Try
 
