@@ -937,7 +937,8 @@ Public Class frm_Appointmentdir12
     ''' Writes the merged file out by the chosen type. For Word it is copied to the chosen path and
     ''' opened with the program Windows links to that file type. For PDF without signing it is
     ''' converted straight to the chosen path and opened; with signing it is converted to a
-    ''' temporary PDF and handed to frm_PdfSign. Every failure is swallowed without a message.
+    ''' temporary PDF and handed to frm_PdfSign. A failed Word copy shows its error message; other
+    ''' failures are swallowed without a message.
     ''' </summary>
     Public Sub printdacument(ByVal tempdocfile As String)
         Dim SaveFileDialog1 As New SaveFileDialog()
@@ -954,6 +955,7 @@ Public Class frm_Appointmentdir12
 
                     Dim ps As System.Diagnostics.Process = System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, gstrMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End Try
             End If
 
