@@ -439,17 +439,23 @@ Partial Public Class DirectorMasterAddidtionldetails
         ' The null version character keeps the template's PDF version. The final True makes
         ' iTextSharp append changes as an incremental update, so the original XFA form bytes are
         ' kept.
-        stamper = New PdfStamper(reader, New FileStream(strfile, FileMode.Create), ChrW(0), True)
-        fields = stamper.AcroFields
-        Dim xfa As XfaForm = fields.Xfa
-        ' Reads the XML file at that path and merges it into the form's XFA data.
-        xfa.FillXfaForm(strxml)
-        ' Flattening must be set before Close, because the stamper applies it while writing.
-        stamper.FormFlattening = True
-        ' The stamper is closed before the reader because it still reads the template pages while
-        ' writing. Closing it also closes the output file stream.
-        stamper.Close()
-        reader.Close()
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(strfile, FileMode.Create)
+            stamper = New PdfStamper(reader, outStream, ChrW(0), True)
+            fields = stamper.AcroFields
+            Dim xfa As XfaForm = fields.Xfa
+            ' Reads the XML file at that path and merges it into the form's XFA data.
+            xfa.FillXfaForm(strxml)
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+            stamper.FormFlattening = False
+            ' The stamper is closed before the reader because it still reads the template pages while
+            ' writing. Closing it also closes the output file stream.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
