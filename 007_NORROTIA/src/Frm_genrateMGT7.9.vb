@@ -443,18 +443,23 @@ Partial Public Class Frm_genrateMGT7
         Dim reader As New PdfReader(fileName)
         ' The constructor takes the PDF version character and True for append mode, which adds the
         ' changes to the template's content as an incremental update.
-        Dim stamper As New PdfStamper(reader, New FileStream(outputPath, FileMode.Create), CChar("4"), True)
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(outputPath, FileMode.Create)
+            Dim stamper As New PdfStamper(reader, outStream, CChar("4"), True)
 
-        Dim form As AcroFields = stamper.AcroFields
-        Dim xfa As XfaForm = form.Xfa
-        xfa.FillXfaForm((xfaDataString))
+            Dim form As AcroFields = stamper.AcroFields
+            Dim xfa As XfaForm = form.Xfa
+            xfa.FillXfaForm((xfaDataString))
 
-        ' Flattening is requested before Close, because Close writes the output file; the reader
-        ' is closed only after the stamper has finished.
-        stamper.FormFlattening = True
-        stamper.Close()
-
-        reader.Close()
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close). The
+            ' reader is closed only after the stamper has finished.
+            stamper.FormFlattening = False
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
     End Sub
 
     Private Sub rad_cinNotAllocate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rad_cinNotAllocate.CheckedChanged
