@@ -180,17 +180,23 @@ Partial Public Class frm_Form18
         Dim reader As New iTextSharp.text.pdf.PdfReader(sourcefile)
         Dim stamper As iTextSharp.text.pdf.PdfStamper
         Dim fmt1 As Char = CType("0"c, Char)
-        stamper = New iTextSharp.text.pdf.PdfStamper(reader, New System.IO.FileStream(destinationfile, FileMode.Create), fmt1, False)
-        fields = stamper.AcroFields
-        Dim Xfa As iTextSharp.text.pdf.XfaForm = fields.Xfa
-        Xfa.FillXfaForm(xmlfile)
-        ' Flattening turns the filled fields into fixed page content, so the saved PDF is no
-        ' longer editable as a form.
-        stamper.FormFlattening = True
-        ' The stamper must close first, because closing it writes the output stream. The reader is
-        ' released only after that.
-        stamper.Close()
-        reader.Close()
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(destinationfile, FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(reader, outStream, fmt1, False)
+            fields = stamper.AcroFields
+            Dim Xfa As iTextSharp.text.pdf.XfaForm = fields.Xfa
+            Xfa.FillXfaForm(xmlfile)
+            ' Flattening turns the filled fields into fixed page content, so the saved PDF is no
+            ' longer editable as a form.
+            stamper.FormFlattening = True
+            ' The stamper must close first, because closing it writes the output stream. The reader is
+            ' released only after that.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
