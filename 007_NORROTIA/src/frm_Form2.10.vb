@@ -378,17 +378,23 @@ Partial Public Class frm_Form2
         Dim reader = New PdfReader(templatePath)
         ' FileMode.Create overwrites an existing file at the chosen path. ChrW(0) keeps the
         ' template's PDF version, and False writes a full copy instead of an incremental update.
-        Dim stamper = New PdfStamper(reader, New FileStream(pdfpath, FileMode.Create), ChrW(0), False)
-        Dim form = stamper.AcroFields
-        Dim xfaForm = form.Xfa
-        xfaForm.FillXfaForm(xmlpath)
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(pdfpath, FileMode.Create)
+            Dim stamper = New PdfStamper(reader, outStream, ChrW(0), False)
+            Dim form = stamper.AcroFields
+            Dim xfaForm = form.Xfa
+            xfaForm.FillXfaForm(xmlpath)
 
-        ' Flattening is turned off, so the fields stay editable in the saved PDF.
-        stamper.FormFlattening = False
-        ' Closing the stamper writes and closes the output stream. The reader is closed after it
-        ' because the stamper reads from it while writing.
-        stamper.Close()
-        reader.Close()
+            ' Flattening is turned off, so the fields stay editable in the saved PDF.
+            stamper.FormFlattening = False
+            ' Closing the stamper writes and closes the output stream. The reader is closed after it
+            ' because the stamper reads from it while writing.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
