@@ -573,22 +573,28 @@ Public Class frm_GenerateXML23ACANew
         Dim ch As Char = ChrW(0)
         ' A version char of 0 keeps the template's PDF version, and append False rewrites the
         ' file. The FileStream is owned by the stamper.
-        Dim stamper As New PdfStamper(reader, New FileStream(targetPath, FileMode.Create), ch, False)
-        ''' variable fields which is a of type AcroFields is used to access the form. 
-        Dim fields As AcroFields = stamper.AcroFields
-        ''' XFA objects can not be filled by setField.  
-        ''' Use XfaForm instead of AcroFields when Document.Xfa.IsDynamic().
-        ''' Variable xfa is a XfaForm object
-        Dim xfa As XfaForm = fields.Xfa
-        ''' FillXfaForm() for filling only the form fields.
-        xfa.FillXfaForm(xmlData)
-        ''' setting form flattening to false
-        stamper.FormFlattening = False
-        ''' closing streams
-        stamper.Close()
-        ' The reader is closed only after the stamper, because the stamper reads from it until its
-        ' Close has written the output.
-        reader.Close()
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(targetPath, FileMode.Create)
+            Dim stamper As New PdfStamper(reader, outStream, ch, False)
+            ''' variable fields which is a of type AcroFields is used to access the form. 
+            Dim fields As AcroFields = stamper.AcroFields
+            ''' XFA objects can not be filled by setField.  
+            ''' Use XfaForm instead of AcroFields when Document.Xfa.IsDynamic().
+            ''' Variable xfa is a XfaForm object
+            Dim xfa As XfaForm = fields.Xfa
+            ''' FillXfaForm() for filling only the form fields.
+            xfa.FillXfaForm(xmlData)
+            ''' setting form flattening to false
+            stamper.FormFlattening = False
+            ''' closing streams
+            stamper.Close()
+            ' The reader is closed only after the stamper, because the stamper reads from it until its
+            ' Close has written the output.
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
     End Sub
 
     ''' <summary>
