@@ -295,17 +295,23 @@ Partial Public Class frm_XMLGen20B
         Dim reader As iTextSharp.text.pdf.PdfReader = New iTextSharp.text.pdf.PdfReader(templatePath)
         ' The "0" version character keeps the template's PDF version, and False writes a full copy
         ' rather than appending.
-        Dim stamper As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(reader, New FileStream(outputFile, FileMode.Create), CType("0", Char), False)
-        Dim afields As iTextSharp.text.pdf.AcroFields = stamper.AcroFields
-        Dim objxmlform As iTextSharp.text.pdf.XfaForm = afields.Xfa
-        ' Loads the XFA form data from the generated file; flattening stays off, as it would drop the
-        ' XFA form and the data with it.
-        objxmlform.FillXfaForm(xmlPath)
-        stamper.FormFlattening = False
-        ' Closing the stamper writes the output and closes its stream, so it must come before the
-        ' reader is closed.
-        stamper.Close()
-        reader.Close()
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(outputFile, FileMode.Create)
+            Dim stamper As iTextSharp.text.pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(reader, outStream, CType("0", Char), False)
+            Dim afields As iTextSharp.text.pdf.AcroFields = stamper.AcroFields
+            Dim objxmlform As iTextSharp.text.pdf.XfaForm = afields.Xfa
+            ' Loads the XFA form data from the generated file; flattening stays off, as it would drop the
+            ' XFA form and the data with it.
+            objxmlform.FillXfaForm(xmlPath)
+            stamper.FormFlattening = False
+            ' Closing the stamper writes the output and closes its stream, so it must come before the
+            ' reader is closed.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
 
     End Sub
 
