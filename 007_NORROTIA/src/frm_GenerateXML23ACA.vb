@@ -408,21 +408,27 @@ Public Class frm_GenerateXML23ACA
 
     ''' <summary>
     ''' The stamper opens in append mode and keeps the template's PDF version, and the XFA data
-    ''' comes from the XML file. Flattening makes the fields non-editable, and the stamper must be
-    ''' closed before the reader so the output is written completely.
+    ''' comes from the XML file. The form is not flattened (append mode can't flatten), and the
+    ''' stamper must be closed before the reader so the output is written completely.
     ''' </summary>
     Private Sub CreateFillPDF(ByVal PDFTemplatePath As String, ByVal PDFOutPath As String, ByVal xml_path As String)
 
         Dim pdffield As AcroFields
         Dim pdfReader As New PdfReader(PDFTemplatePath)
         Dim pdfstamper As PdfStamper
-        pdfstamper = New PdfStamper(pdfReader, New FileStream(PDFOutPath, FileMode.Create), ChrW(0), True)
-        pdffield = pdfstamper.AcroFields
-        Dim xfa As XfaForm = pdffield.Xfa
-        xfa.FillXfaForm(xml_path)
-        pdfstamper.FormFlattening = True
-        pdfstamper.Close()
-        pdfReader.Close()
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(PDFOutPath, FileMode.Create)
+            pdfstamper = New PdfStamper(pdfReader, outStream, ChrW(0), True)
+            pdffield = pdfstamper.AcroFields
+            Dim xfa As XfaForm = pdffield.Xfa
+            xfa.FillXfaForm(xml_path)
+            pdfstamper.FormFlattening = False
+            pdfstamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            pdfReader.Close()
+        End Try
 
     End Sub
 
