@@ -530,21 +530,26 @@ Partial Public Class frm_Form1A
         Dim reader As PdfReader = New PdfReader(newFile)
 
         ' open the stream 
-        Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream( _
-            outputFile, FileMode.Create), "1"c, False)
+        Dim outStream As FileStream = Nothing
+        Try
+            outStream = New FileStream(outputFile, FileMode.Create)
+            Dim stamper As PdfStamper = New PdfStamper(reader, outStream, "1"c, False)
 
-        'Getting the Prefilling Information form acroFields 
-        Dim form As AcroFields = stamper.AcroFields
-        Dim XFA As XfaForm = form.Xfa
+            'Getting the Prefilling Information form acroFields 
+            Dim form As AcroFields = stamper.AcroFields
+            Dim XFA As XfaForm = form.Xfa
 
-        XFA.FillXfaForm(strXBRLFileDate)
+            XFA.FillXfaForm(strXBRLFileDate)
 
-        ' Flattening stays off, as it would drop the XFA form and the prefilled information with it
-        stamper.FormFlattening = False
-        ' Closing the stamper writes the flattened PDF and closes the output FileStream; the
-        ' reader is closed only after that.
-        stamper.Close()
-        reader.Close()
+            ' Flattening stays off, as it would drop the XFA form and the prefilled information with it
+            stamper.FormFlattening = False
+            ' Closing the stamper writes the flattened PDF and closes the output FileStream; the
+            ' reader is closed only after that.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
 
     End Sub
 
