@@ -365,8 +365,10 @@ Partial Public Class frm_Form17
         Dim reader As PdfReader = New PdfReader(OldPath)
         Dim appearance As Char = CType(vbNullChar, Char)
 
+        Dim outStream As FileStream = Nothing
         Try
-            Dim stamper As PdfStamper = New PdfStamper(reader, New FileStream(path, FileMode.Create), appearance, True)
+            outStream = New FileStream(path, FileMode.Create)
+            Dim stamper As PdfStamper = New PdfStamper(reader, outStream, appearance, True)
             Dim fields As AcroFields = stamper.AcroFields
             Dim xfa As XfaForm
             xfa = fields.Xfa
@@ -374,8 +376,10 @@ Partial Public Class frm_Form17
             ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
             stamper.FormFlattening = False
             stamper.Close()
-            reader.Close()
         Catch ex As Exception
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
         End Try
 
 
