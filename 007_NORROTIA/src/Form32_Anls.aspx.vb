@@ -477,17 +477,23 @@ Partial Public Class frm_Form32
         Dim reader As New iTextSharp.text.pdf.PdfReader(m_strPdfPath)
         ' FileMode.Create overwrites an existing result file; Char.MinValue keeps the template's
         ' PDF version and False means a full rewrite rather than an appended revision.
-        Dim stamper As New iTextSharp.text.pdf.PdfStamper(reader, New System.IO.FileStream(m_strPdfResultPath, IO.FileMode.Create), Char.MinValue, False)
-        Dim xfa As iTextSharp.text.pdf.XfaForm = stamper.AcroFields.Xfa
-        xfa.FillXfaForm(m_strXmlPath)
+        Dim outStream As IO.FileStream = Nothing
+        Try
+            outStream = New IO.FileStream(m_strPdfResultPath, IO.FileMode.Create)
+            Dim stamper As New iTextSharp.text.pdf.PdfStamper(reader, outStream, Char.MinValue, False)
+            Dim xfa As iTextSharp.text.pdf.XfaForm = stamper.AcroFields.Xfa
+            xfa.FillXfaForm(m_strXmlPath)
 
-        ' Flattening turns the filled fields into fixed page content, so the saved PDF can no
-        ' longer be edited as a form.
-        stamper.FormFlattening = True
-        ' Closing the stamper writes the output and closes the FileStream it was given; the reader
-        ' is closed after it.
-        stamper.Close()
-        reader.Close()
+            ' Flattening turns the filled fields into fixed page content, so the saved PDF can no
+            ' longer be edited as a form.
+            stamper.FormFlattening = True
+            ' Closing the stamper writes the output and closes the FileStream it was given; the reader
+            ' is closed after it.
+            stamper.Close()
+        Finally
+            If outStream IsNot Nothing Then outStream.Close()
+            reader.Close()
+        End Try
 
     End Sub
 
