@@ -153,6 +153,19 @@ Namespace CompanyPeople
         End Sub
 
         <Fact>
+        Public Sub GroupNameOfOnlySpacesIsRefusedAtTheGroupMaster()
+            Dim frm As New frm_GroupMaster
+            frm.SendOption()
+            Open(frm)
+            Field(Of Control)(frm, "txt_GroupName").Text = "   "
+            Field(Of ComboBox)(frm, "cmb_State").SelectedIndex = 1
+            Field(Of Button)(frm, "btnSave").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(Shown, Function(s) s.Contains("Please Fill the Group Name"))
+            Assert.Equal(0, Query("select * from GroupMaster").Rows.Count)
+        End Sub
+
+        <Fact>
         Public Sub DeletingAYearRemovesTheCompanysDataOfThatYear()
             Query("insert into Form_AOC4 (FYear) values (2020)")
             Query("insert into Form_AOC4 (FYear) values (2021)")
