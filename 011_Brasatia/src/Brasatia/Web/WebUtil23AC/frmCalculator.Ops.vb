@@ -41,8 +41,8 @@ Partial Public Class frmCalculator
         End If
         dblOpr = result
         If op = "="c Then
-            txtData.Text = result.ToString()
-            sValue = result.ToString()
+            txtData.Text = result.ToString(System.Globalization.CultureInfo.InvariantCulture)
+            sValue = result.ToString(System.Globalization.CultureInfo.InvariantCulture)
             sOperator = ""
             bNewDig = False
         Else
