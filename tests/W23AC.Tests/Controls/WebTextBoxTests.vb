@@ -100,5 +100,26 @@ Namespace Controls
             Assert.False(c.Rejects("1"c))
             Assert.True(c.Rejects("2"c))
         End Sub
+
+        <Fact>
+        Public Sub ListSearchFindsTheItemOfTheFirstTypedLetter()
+            ' A search box tied to a list, as the resolution master's: "S" is typed, then Enter.
+            Dim list As New ListView
+            list.Columns.Add("Id")
+            list.Columns.Add("Name")
+            list.Items.Add("1").SubItems.Add("Ordinary resolution")
+            list.Items.Add("2").SubItems.Add("Special resolution")
+            Dim b As New TypingBox With {.ListView = list}
+            Using screen As New Form
+                screen.Controls.AddRange({list, b})
+                screen.Show()
+                Dim found As ListViewItem = Nothing
+                AddHandler b.ListItemFound, Sub(item) found = item
+                Assert.False(b.Rejects("S"c))
+                b.Text = "S"
+                b.Rejects(ChrW(13))
+                Assert.Same(list.Items(1), found)
+            End Using
+        End Sub
     End Class
 End Namespace
