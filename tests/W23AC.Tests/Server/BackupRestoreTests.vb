@@ -76,5 +76,70 @@ Namespace Server
                 End Try
             End Try
         End Sub
+        <Fact>
+        Public Sub RestoringTwoCheckedCompaniesAddsEachOnce()
+            Dim work As String = Path.Combine(Path.GetTempPath(), "wmcasrv-test-" & Guid.NewGuid().ToString("N"))
+            Dim oldDb As String = W23ACDALC.DatabaseSetup.DBPath
+            Dim cda As String = Path.Combine(work, "Two.cda")
+            Dim names As New List(Of String)
+            ' The restore screen's file dialog is answered with the backup; its messages are closed.
+            Dim closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            If f.Modal AndAlso f.GetType().FullName.Contains("CommonDialog") Then
+                                                XmlImport.XmlJobsTests.AnswerFileDialog(f, cda)
+                                            ElseIf f.Modal Then
+                                                f.Close()
+                                            End If
+                                        Next
+                                    End Sub
+            Try
+                UseNewDatabase(Path.Combine(work, "live"))
+                Dim acme As Integer = Insert("Acme", "Acme Traders Private Limited", "acme", "s3cret")
+                Dim bolt As Integer = Insert("Bolt", "Bolt Engineering Private Limited", "bolt", "b0lt")
+                Dim backup As New List(Of WMCASRV.ClientBackup) From {
+                    New WMCASRV.ClientBackup With {.CompId = acme, .DisplayName = "Acme"},
+                    New WMCASRV.ClientBackup With {.CompId = bolt, .DisplayName = "Bolt"}}
+                Assert.True(App.Buffers.AppSession.BackupFinancialYear(cda, backup))
+
+                ' Restore into an empty database as the tray menu's Restore Data opens it: both rows
+                ' ticked, then the restore button.
+                UseNewDatabase(Path.Combine(work, "restored"))
+                closer.Start()
+                Using form As New WMCASRV.frm_restoredataBase()
+                    form.SendOption()
+                    form.Show()
+                    Dim rows = CType(Member(form, "_LvwFileToRestore").GetValue(form), ListView).Items
+                    Dim stopAt As Date = Date.Now.AddSeconds(15)
+                    Do While rows.Count < 2 AndAlso Date.Now < stopAt
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    Loop
+                    Assert.Equal(2, rows.Count)
+                    For Each row As ListViewItem In rows
+                        row.Checked = True
+                    Next
+                    CType(Member(form, "_BtnBackup").GetValue(form), Button).PerformClick()
+                End Using
+                Using dalc As New W23ACDALC.BackupRestore_DALC()
+                    names = dalc.GetDataCompanyList().Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("display_name"))).ToList()
+                End Using
+                names.Sort()
+                Assert.Equal({"Acme", "Bolt"}, names.ToArray())
+            Finally
+                closer.Stop()
+                W23ACDALC.DatabaseSetup.DBPath = oldDb
+                Try
+                    Directory.Delete(work, True)
+                    ' What the restore copied and unpacked beside the program.
+                    For i As Integer = 1 To 3
+                        File.Delete(Path.Combine(Application.StartupPath, i & ".mdb"))
+                    Next
+                    Directory.Delete(Path.Combine(Application.StartupPath, "backup"), True)
+                    File.Delete(Path.Combine(Application.StartupPath, "Backup.cda"))
+                Catch
+                End Try
+            End Try
+        End Sub
     End Class
 End Namespace
