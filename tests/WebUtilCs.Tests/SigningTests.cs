@@ -93,6 +93,26 @@ namespace WebUtilCs.Tests
         }
 
         [Fact]
+        public void SignInP12ModeSignsWithoutWaitingForAWindow()
+        {
+            MakePdf("return.pdf");
+            SignDoc doc = new SignDoc();
+            Assert.True(doc.SetParameter("P12", MakeP12(), P12Password, dir, "", ""));
+            string dest = Path.Combine(dir, "return-signed.pdf");
+
+            // A caller with nobody at the screen: the call must end on its own.
+            bool signed = false;
+            var call = new System.Threading.Thread(() => signed = doc.Sign(Path.Combine(dir, "return.pdf"), dest, "")) { IsBackground = true };
+            call.Start();
+            Assert.True(call.Join(TimeSpan.FromSeconds(60)), "Sign is still waiting");
+            Assert.True(signed);
+
+            PdfReader reader = new PdfReader(dest);
+            Assert.Single(reader.AcroFields.GetSignatureNames());
+            reader.Close();
+        }
+
+        [Fact]
         public void ProtectedPdfOpensOnlyWithItsPassword()
         {
             MakePdf("notice.pdf");
