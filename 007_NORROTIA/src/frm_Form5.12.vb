@@ -159,7 +159,8 @@ Partial Public Class frm_Form5
                 Dim xfa As XfaForm = new_form.Xfa
                 ' The XML file at this path is merged into the template's XFA data.
                 xfa.FillXfaForm(getxmlvalue)
-                stamper.FormFlattening = True
+                ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+                stamper.FormFlattening = False
                 stamper.Close()
             End Using
             redr.Close()
