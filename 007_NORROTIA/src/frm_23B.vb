@@ -704,8 +704,8 @@ Public Class frm_23B
             ' Reads the XML that GenerateXml wrote at that path.
             Xfa1.FillXfaForm(empxacrofromscbCCI)
 
-            ' Flattening is requested before Close writes the output file.
-            pdfstamper1.FormFlattening = True
+            ' Flattening stays off: a stamper in append mode can't flatten (it throws on Close).
+            pdfstamper1.FormFlattening = False
             pdfstamper1.Close()
             pdfreader.Close()
         Catch Catchexception As Exception
