@@ -554,7 +554,7 @@ Public Class FormMGT_15vb
         Dim path4 As String = "\Temp_Form\MGT15\"
         Dim F_Save As String
 
-        F_Save = path3 & path4 & Date.Now.ToString("yyymmddhhmmss") & "_Form_MGT_15.pdf"
+        F_Save = path3 & path4 & Date.Now.ToString("yyymmddHHmmss") & "_Form_MGT_15.pdf"
         IO.Directory.CreateDirectory(path3 & path4)
         Application.DoEvents()
         Dim oForm2 As New frm_wait
