@@ -50,6 +50,39 @@ Namespace EForms1
         End Sub
 
         <Fact>
+        Public Sub Form5SaveTakesATenDigitCodeAndClearsTheMismatchedCode()
+            Launch(Main, "ITRRIT_Form5")
+            Dim frm = Opened(Of frm_Form5)()
+            Press(Field(Of RadioButton)(frm, "RadioButton1"))
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox9")).Text = "A"
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox10")).Text = "B"
+            For Each name In {"TextBox56", "TextBox74", "TextBox62", "TextBox64", "TextBox11", "TextBox13", "TextBox14", "TextBox18", "TextBox48", "TextBox137", "TextBox136", "TextBox135", "TextBox157", "TextBox158", "TextBox156", "TextBox170", "TextBox169", "TextBox168", "TextBox155", "TextBox167", "TextBox126", "TextBox161", "TextBox127", "TextBox128", "TextBox202", "TextBox129", "TextBox130", "TextBox131"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "2"
+            Next
+            For Each name In {"TextBox61", "TextBox63", "TextBox65"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "1"
+            Next
+            ' A total code of ten digits, the most allowed, with the code that must equal it.
+            AssertPlaced(Field(Of TextBox)(frm, "TextBox9")).Text = "1234567890"
+            AssertPlaced(Field(Of TextBox)(frm, "TextBox60")).Text = "1234567890"
+            ' The second-level code differs from its unit code: that code is the one cleared, the other boxes keep their text.
+            Field(Of TextBox)(frm, "TextBox11").Text = "3"
+            Dim save = Field(Of Button)(frm, "btn_save")
+            Messages.Clear()
+            Press(save)
+            Assert.Single(Messages)
+            Assert.Equal("", Field(Of TextBox)(frm, "TextBox11").Text)
+            Assert.Equal("2", Field(Of TextBox)(frm, "TextBox14").Text)
+            Assert.Equal("1234567890", Field(Of TextBox)(frm, "TextBox9").Text)
+            ' With the code typed again the checks pass and the save goes on.
+            Field(Of TextBox)(frm, "TextBox11").Text = "2"
+            Messages.Clear()
+            Dim ex = Record.Exception(Sub() Press(save))
+            Assert.Empty(Messages)
+            Assert.IsType(Of InvalidCastException)(ex.InnerException)
+        End Sub
+
+        <Fact>
         Public Sub Form5DifferenceCountsAnEmptyAmountAsZero()
             Launch(Main, "ITRRIT_Form5")
             Dim frm = Opened(Of frm_Form5)()
