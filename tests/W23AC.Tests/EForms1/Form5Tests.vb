@@ -83,6 +83,31 @@ Namespace EForms1
         End Sub
 
         <Fact>
+        Public Sub Form5SaveTakesAnAuditReportDatedAfterTheAuditPeriod()
+            Launch(Main, "ITRRIT_Form5")
+            Dim frm = Opened(Of frm_Form5)()
+            Press(Field(Of RadioButton)(frm, "RadioButton3"))
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox9")).Text = "A"
+            AssertPlaced(Field(Of ComboBox)(frm, "ComboBox10")).Text = "B"
+            For Each name In {"TextBox56", "TextBox9", "TextBox74", "TextBox60", "TextBox62", "TextBox64", "TextBox11", "TextBox13", "TextBox14", "TextBox18", "TextBox48", "TextBox137", "TextBox136", "TextBox135", "TextBox157", "TextBox158", "TextBox156", "TextBox170", "TextBox169", "TextBox168", "TextBox155", "TextBox167", "TextBox126", "TextBox161", "TextBox127", "TextBox128", "TextBox202", "TextBox129", "TextBox130", "TextBox131"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "2"
+            Next
+            For Each name In {"TextBox61", "TextBox63", "TextBox65"}
+                AssertPlaced(Field(Of TextBox)(frm, name)).Text = "1"
+            Next
+            ' The audit period runs through 2020 and its report is dated in March 2021.
+            For Each p In {New KeyValuePair(Of String, Date)("dateTimePicker7", New Date(2020, 1, 1)), New KeyValuePair(Of String, Date)("DateTimePicker5", New Date(2020, 12, 31)), New KeyValuePair(Of String, Date)("dateTimePicker1", New Date(2021, 3, 1))}
+                Dim picker = AssertPlaced(Field(Of DateTimePicker)(frm, p.Key))
+                picker.Value = p.Value
+                picker.Checked = True
+            Next
+            Messages.Clear()
+            Dim ex = Record.Exception(Sub() Press(Field(Of Button)(frm, "btn_save")))
+            Assert.Empty(Messages)
+            Assert.IsType(Of InvalidCastException)(ex.InnerException)
+        End Sub
+
+        <Fact>
         Public Sub Form5DifferenceCountsAnEmptyAmountAsZero()
             Launch(Main, "ITRRIT_Form5")
             Dim frm = Opened(Of frm_Form5)()
