@@ -1,4 +1,4 @@
-' Round 2 (r2b): members ClsImportMultiXMLFormAoc4 uses and no piece declares, written from their callers.
+' Members ClsImportMultiXMLFormAoc4 uses and no piece declares, written from their callers.
 Partial Class ClsImportMultiXMLFormAoc4
     ''' <summary>
     ''' Puts the chosen filing XML at the working path the import reads from; True when it is there.

@@ -1,4 +1,4 @@
-' Round 2 (r2b): more members ClsSH3 uses and no piece declares, written from their callers.
+' More members ClsSH3 uses and no piece declares, written from their callers.
 Imports Net.Sgoliver.NRtfTree.Core
 
 Partial Class ClsSh3

@@ -1,4 +1,4 @@
-' RTF tree helpers that ClsdirReport calls and no piece declares (round 2, r2b), written from the
+' RTF tree helpers that ClsdirReport calls and no piece declares, written from the
 ' callers over NRtfTreeUtil: a tag is a selected node with the text it carries (sdtvar).
 Imports Net.Sgoliver.NRtfTree.Core
 

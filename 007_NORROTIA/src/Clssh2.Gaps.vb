@@ -5,7 +5,7 @@ Partial Class Clssh2
     Private Function GetCurrentDate() As Object
         Return cls.GetCurrentDate()
     End Function
-    ' A template tag: the group holding it (ar(0)) and its descriptor (ar(1)); see Clssh2.GapsR2b.vb.
+    ' A template tag: the group holding it (ar(0)) and its descriptor (ar(1)); see Clssh2.GapsNodeTypes.vb.
     Private Function Get_XbrlData_RTFstring(ByVal p1 As Object) As Object
         Return GetTagInfo(TryCast(p1, Net.Sgoliver.NRtfTree.Core.RtfTreeNode))
     End Function

@@ -1,4 +1,4 @@
-' Round 2 (r2b): the kinds of merge field a template tag names (DataMargeNode), as Clssh2 tells them apart.
+' The kinds of merge field a template tag names (DataMargeNode), as Clssh2 tells them apart.
 Partial Class Clssh2
     Friend Enum NodeType
         DateTime

@@ -1,4 +1,4 @@
-' Members that clsImportXMLFormAoc4.2.vb and clsImportXMLFormAoc4.8.vb use and no piece of
+' Members that clsImportXMLFormAoc4.TagAmounts.vb and clsImportXMLFormAoc4.FieldReaders.vb use and no piece of
 ' ClsImportXMLFormAoc4 declares, written from their callers.
 Imports System.Globalization
 

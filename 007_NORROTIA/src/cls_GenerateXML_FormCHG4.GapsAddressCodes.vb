@@ -1,5 +1,5 @@
 ' More members that cls_GenerateXML_FormCHG4 uses and no piece declares, written from their callers.
-' EC ends a tag (like SC in the GapsP2 piece).
+' EC ends a tag (like SC in the GapsNamedValues piece).
 Partial Public Class cls_GenerateXML_FormCHG4
     Private Const EC As String = ">"
 

@@ -27,7 +27,7 @@ Partial Public Class cls_GenerateXML_FormMGT7
     ''' that is not present.
     ''' </summary>
     Private ds As Data.DataSet
-    ' Closing tags for StartIGGRP and StartPayeeGRP (stand-ins, like those in GapsP2).
+    ' Closing tags for StartIGGRP and StartPayeeGRP (stand-ins, like those in GapsNamedValues).
     Private Const EndIGGRP As String = ""
     Private Const EndPayeeGRP As String = ""
 

@@ -1,4 +1,4 @@
-' Round 2 (r2b): the table of dsXBRLData holding AccountingStandardName. No query or schema names
+' The table of dsXBRLData holding AccountingStandardName. No query or schema names
 ' it, so it stands in as "" (Fillifrs then finds no table and leaves mdl_Decimal as it is).
 Partial Class cls_Generatexml_FormAOC4
     Private Const TableName As String = ""

@@ -1,4 +1,4 @@
-' Members that cls_Generatexml_FormAOC4 uses and no piece declares (round 2, r2bx), written from their callers.
+' Members that cls_Generatexml_FormAOC4 uses and no piece declares, written from their callers.
 Partial Class cls_Generatexml_FormAOC4
 
     ''' <summary>The value as trimmed text for the report; Nothing or DBNull gives "".</summary>
