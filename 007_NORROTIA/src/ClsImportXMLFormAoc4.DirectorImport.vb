@@ -227,11 +227,11 @@ Partial Public Class ClsImportXMLFormAoc4
 
                     ' The three father-name parts are joined with spaces and the outer ends
                     ' trimmed; empty middle parts still leave double spaces inside.
-                    aaap.Data_DirectMaster.Flag_C3 = CStr(signatory.Fa_First_Name.Trim & " " & signatory.Fa_Middle_Name.Trim & " " & signatory.Fa_Last_Name.Trim).Trim
-                    aaap.Data_AddressD.Line1 = CStr(signatory.AddLine1.Trim)
-                    aaap.Data_AddressD.Line2 = CStr(signatory.AddLine2.Trim)
-                    aaap.Data_AddressD.City = CStr(signatory.CIty.Trim)
-                    aaap.Data_AddressD.Pin = CStr(signatory.PinCode.Trim)
+                    aaap.Data_DirectMaster.Flag_C3 = (signatory.Fa_First_Name.Trim & " " & signatory.Fa_Middle_Name.Trim & " " & signatory.Fa_Last_Name.Trim).Trim
+                    aaap.Data_AddressD.Line1 = signatory.AddLine1.Trim
+                    aaap.Data_AddressD.Line2 = signatory.AddLine2.Trim
+                    aaap.Data_AddressD.City = signatory.CIty.Trim
+                    aaap.Data_AddressD.Pin = signatory.PinCode.Trim
 
                     ' Only these two exact country strings set FlagC1; any other value leaves it
                     ' as it was.
