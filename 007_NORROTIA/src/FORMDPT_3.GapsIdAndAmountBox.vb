@@ -1,4 +1,4 @@
-' Round 2 (r2b): more members FORMDPT_3 uses and no piece declares. FIELD_ID is the id column of the
+' More members FORMDPT_3 uses and no piece declares. FIELD_ID is the id column of the
 ' statement rows, named like FIELD_DATA_INPUT; the amount box the limit is taken from is created with
 ' the form (As New), like the other pieces' gaps.
 Partial Class FORMDPT_3

@@ -1,4 +1,4 @@
-' Members that Form1 uses and no piece declares (round 2, r2bx), written from their callers.
+' Members that Form1 uses and no piece declares, written from their callers.
 Partial Class Form1
 
     ''' <summary>

@@ -1,4 +1,4 @@
-' Round 2 (r2b): the common set-up of the screen (Brasatia's FormUtil holds it).
+' The common set-up of the screen (Brasatia's FormUtil holds it).
 Partial Class FormSHEX_10
     Private Sub SetFormDefaults(ByVal frm As Form)
         Brasatia.Web.WebUtil23AC.FormUtil.SetFormProperties(frm)

@@ -1,4 +1,4 @@
-' Round 2 (r2b): members FormSH_3 uses and no piece declares: the common screen set-up (Brasatia's
+' Members FormSH_3 uses and no piece declares: the common screen set-up (Brasatia's
 ' FormUtil holds it) and the main window the screens it opens go into.
 Partial Class FormSH_3
     Private Sub SetFormSettings(ByVal frm As Form)
