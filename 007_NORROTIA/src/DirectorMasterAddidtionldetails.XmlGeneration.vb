@@ -1,8 +1,8 @@
 Partial Public Class DirectorMasterAddidtionldetails
     Inherits System.Windows.Forms.Form
 
-    Dim intCompId As Int32 ' ST-576-H
-    Private int_QuarterId As Int32 ' ST-576-H
+    Dim intCompId As Int32
+    Private int_QuarterId As Int32
     Private frm As frm_wait
 
     Private bln_IsSelectionRemoved As Boolean
@@ -97,7 +97,7 @@ Partial Public Class DirectorMasterAddidtionldetails
 
             ' The suggested name embeds the company name, giving
             ' "Util23AC_<CompanyName>_Director3_KYC.XML".
-            dlgSaveFile.FileName = "Util23AC_" & gstru_AppInfo.CompanyName & "_Director3_KYC.XML" 'ST-576-H
+            dlgSaveFile.FileName = "Util23AC_" & gstru_AppInfo.CompanyName & "_Director3_KYC.XML"
 
             If CType(dlgSaveFile.ShowDialog(), DialogResult) = DialogResult.OK Then
 
