@@ -99,7 +99,7 @@ Partial Public Class DirectorMasterAddidtionldetails
             ' "Util23AC_<CompanyName>_Director3_KYC.XML".
             dlgSaveFile.FileName = "Util23AC_" & gstru_AppInfo.CompanyName & "_Director3_KYC.XML"
 
-            If CType(dlgSaveFile.ShowDialog(), DialogResult) = DialogResult.OK Then
+            If dlgSaveFile.ShowDialog() = DialogResult.OK Then
 
                 Try
                     ' SaveGeneratedXml gets the ITR-U folder, the path picked in the dialog and
