@@ -1,4 +1,4 @@
-' Round 2 (r2b): table and column names frm_CapitalStructure reads from CapitalStructure_BLL.GetData.
+' Table and column names frm_CapitalStructure reads from CapitalStructure_BLL.GetData.
 ' The capital-structure rows come back as the CapitalStructure table (DatabaseSetup.DBCapitalStru)
 ' with the schema's columns; the entity-name table and its column are named nowhere: stand-ins ("").
 Partial Class frm_CapitalStructure
