@@ -1,4 +1,4 @@
-' Round 2 (r2b): more members Frm_CommiteeMaster uses and no piece declares, written from their callers.
+' More members Frm_CommiteeMaster uses and no piece declares, written from their callers.
 Partial Public Class Frm_CommiteeMaster
     ''' <summary>The open screens the committee screen hands on to: the main window's board-meeting control.</summary>
     Private NotInheritable Class FormCol
