@@ -1,4 +1,4 @@
-' Round 2 (r2b): after an update getview has already refilled this screen's list; the other screens
+' After an update getview has already refilled this screen's list; the other screens
 ' read the company afresh when they next load, so nothing more is refreshed here.
 Partial Class Frm_CompanyMas
     Private Sub RefreshData()
