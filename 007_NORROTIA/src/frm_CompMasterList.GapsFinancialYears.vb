@@ -1,4 +1,4 @@
-' Members that frm_CompMasterList uses and no piece declares (round 2, r2b), written from their callers.
+' Members that frm_CompMasterList uses and no piece declares, written from their callers.
 Partial Public Class frm_CompMasterList
 
     ''' <summary>A financial year in the year combo: 1 April to 31 March.</summary>
