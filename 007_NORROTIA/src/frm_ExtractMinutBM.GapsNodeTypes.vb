@@ -1,4 +1,4 @@
-' Round 2 (r2b): the node kinds frm_ExtractMinutBM stores as TagType of the nodes it extracts
+' The node kinds frm_ExtractMinutBM stores as TagType of the nodes it extracts
 ' (NT_Secra for a node matched in the template, CT_Secra for one that is not). Their numbers are
 ' values the code hides, like CNodeType in frm_ExtractMinutBM.Gaps.vb: plain stand-ins (0).
 Partial Class frm_ExtractMinutBM
