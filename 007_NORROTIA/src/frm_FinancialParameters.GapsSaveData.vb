@@ -1,4 +1,4 @@
-' Round 2 (r2b): the update button's save is the form's SaveParameters (one save of the same fields).
+' The update button's save is the form's SaveParameters (one save of the same fields).
 Partial Public Class frm_FinancialParameters
     Private Sub SaveData()
         SaveParameters()
