@@ -1,4 +1,4 @@
-' Round 2 (r2b): the screen names its tables, fields and the main window as NORROTIA.W23ACEntity.X.
+' The screen names its tables, fields and the main window as NORROTIA.W23ACEntity.X.
 ' No entity holds those names, so they stand here, inside the class (a namespace NORROTIA.W23ACEntity
 ' would hide the W23ACEntity library from the whole program). Table and field names are values the
 ' code hides: plain stand-ins (""). gpMDIForm opens the share-capital screen as the main menu does.
