@@ -1,4 +1,4 @@
-' Members that frm_ExportList uses and no piece declares (round 2, r2bx), written from their callers.
+' Members that frm_ExportList uses and no piece declares, written from their callers.
 Partial Class frm_ExportList
 
     ''' <summary>
