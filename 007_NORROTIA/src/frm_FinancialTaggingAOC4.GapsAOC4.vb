@@ -1,5 +1,5 @@
 ' More members that the pieces of frm_FinancialTaggingAOC4 use and no piece declares, written from
-' their callers (see also frm_FinancialTaggingAOC4.GapsP2.vb). Lookups of a grid row or node search
+' their callers (see also frm_FinancialTaggingAOC4.GapsValueConversions.vb). Lookups of a grid row or node search
 ' the form's tree grids; where the callers show only a member's shape the body is left empty with a
 ' one-line note. Numeric-id lookups (CaptionLanguage, ModuleReference.GetReference, getElementKey,
 ' the *TagCode constants) are values the code hides: plain stand-ins returning the empty value.

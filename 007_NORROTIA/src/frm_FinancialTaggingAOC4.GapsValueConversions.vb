@@ -2,7 +2,7 @@
 ' The named table, column, key and caption values below are values the code hides behind names:
 ' plain stand-ins holding an empty value (0 or "").
 Partial Public Class frm_FinancialTaggingAOC4
-    ' The keys of the content, dimension and facial-item lists (frm_FinancialTaggingAOC4.2.vb) only
+    ' The keys of the content, dimension and facial-item lists (frm_FinancialTaggingAOC4.SettingsLoading.vb) only
     ' need to differ from one another: each holds its own name.
     Private intCurYear As Integer
     Private intPrevYear As Integer
