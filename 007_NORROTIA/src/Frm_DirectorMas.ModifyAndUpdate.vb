@@ -171,8 +171,8 @@ Partial Public Class Frm_DirectorMas
         ' SelectedValue is cast to Integer, which needs the occupation list to have a value-bound
         ' item selected.
         ClsObj_DirectMas.Data_DirectMaster.DesignationID = CType(cmbMainOccupation.SelectedValue, Integer)
-        ClsObj_DirectMas.Data_DirectMaster.PAN = CType(txtpan.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.PassPortNo = CType(txtPassport.Text, String)
+        ClsObj_DirectMas.Data_DirectMaster.PAN = txtpan.Text
+        ClsObj_DirectMas.Data_DirectMaster.PassPortNo = txtPassport.Text
         ' DOB is taken from the picker's Value only when the picker is checked; otherwise it is 0.
         If dtpDOB.Checked = True Then
             ClsObj_DirectMas.Data_DirectMaster.DOB = CType(UtilHelper.DateToNumber(dtpDOB.Value), Int64)
@@ -204,12 +204,12 @@ Partial Public Class Frm_DirectorMas
         If cmbOcuparea.SelectedIndex >= 0 Then
             ClsObj_DirectMas.Data_DirectMaster.OcupationArea = CType(cmbOcuparea.ItemData(cmbOcuparea.SelectedIndex), String)
         End If
-        ClsObj_DirectMas.Data_DirectMaster.Flag_C2 = CType(txtDesigDate.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.Flag_C3 = CType(txtPosHeld.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.Flag_C4 = CType(txtNonPosHeld.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.DLNO = CType(txtDLNO.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.Flag_C5 = CType(txtCanID.Text, String)
-        ClsObj_DirectMas.Data_DirectMaster.Flag_C6 = CType(txtVoterId.Text, String)
+        ClsObj_DirectMas.Data_DirectMaster.Flag_C2 = txtDesigDate.Text
+        ClsObj_DirectMas.Data_DirectMaster.Flag_C3 = txtPosHeld.Text
+        ClsObj_DirectMas.Data_DirectMaster.Flag_C4 = txtNonPosHeld.Text
+        ClsObj_DirectMas.Data_DirectMaster.DLNO = txtDLNO.Text
+        ClsObj_DirectMas.Data_DirectMaster.Flag_C5 = txtCanID.Text
+        ClsObj_DirectMas.Data_DirectMaster.Flag_C6 = txtVoterId.Text
         If cmbState.SelectedIndex >= 0 Then
             ClsObj_DirectMas.Data_DirectMaster.Flag_C7 = CType(cmbState.ItemData(cmbState.SelectedIndex), String)
         End If
@@ -229,17 +229,17 @@ Partial Public Class Frm_DirectorMas
         ClsObj_DirectMas.Data_AddressD.Id = MasterAddressId
         ' Address text fields are copied as typed, with no trimming, unlike the state and district
         ' values below.
-        ClsObj_DirectMas.Data_AddressD.Line1 = CType(txtLine1.Text, String)
-        ClsObj_DirectMas.Data_AddressD.Line2 = CType(txtLine2.Text, String)
-        ClsObj_DirectMas.Data_AddressD.City = CType(TxtCity.Text, String)
-        ClsObj_DirectMas.Data_AddressD.email = CType(TxtEmail.Text, String)
-        ClsObj_DirectMas.Data_AddressD.Pin = CType(TxtPin.Text, String)
-        ClsObj_DirectMas.Data_AddressD.Phone = CType(TxtPhoneNo.Text, String)
-        ClsObj_DirectMas.Data_AddressD.PhoneCode = CType(txt_Code.Text, String)
-        ClsObj_DirectMas.Data_AddressD.Mobile = CType(TxtMobileNo.Text, String)
-        ClsObj_DirectMas.Data_AddressD.FlagC2 = CType(txtOffPhoneNo.Text, String)
-        ClsObj_DirectMas.Data_AddressD.FlagC1 = CType(Txt_OffMobileNo.Text, String)
-        ClsObj_DirectMas.Data_AddressD.Fax = CType(TxtFax.Text, String)
+        ClsObj_DirectMas.Data_AddressD.Line1 = txtLine1.Text
+        ClsObj_DirectMas.Data_AddressD.Line2 = txtLine2.Text
+        ClsObj_DirectMas.Data_AddressD.City = TxtCity.Text
+        ClsObj_DirectMas.Data_AddressD.email = TxtEmail.Text
+        ClsObj_DirectMas.Data_AddressD.Pin = TxtPin.Text
+        ClsObj_DirectMas.Data_AddressD.Phone = TxtPhoneNo.Text
+        ClsObj_DirectMas.Data_AddressD.PhoneCode = txt_Code.Text
+        ClsObj_DirectMas.Data_AddressD.Mobile = TxtMobileNo.Text
+        ClsObj_DirectMas.Data_AddressD.FlagC2 = txtOffPhoneNo.Text
+        ClsObj_DirectMas.Data_AddressD.FlagC1 = Txt_OffMobileNo.Text
+        ClsObj_DirectMas.Data_AddressD.Fax = TxtFax.Text
         ' When no country is selected, StateId, CountryID, StateDetail and District are all left
         ' unset.
         If cmbCounteryName.SelectedIndex >= 0 Then
@@ -252,14 +252,14 @@ Partial Public Class Frm_DirectorMas
                 If cmbCounteryName.SelectedIndex >= 0 Then
                     ClsObj_DirectMas.Data_AddressD.CountryID = CType(MasterClass.NullToBlank(cmbCounteryName.ItemData(cmbCounteryName.SelectedIndex)), Integer)
                 End If
-                ClsObj_DirectMas.Data_AddressD.District = CType(cmbDistrict.Text.Trim, String)
+                ClsObj_DirectMas.Data_AddressD.District = cmbDistrict.Text.Trim
             Else
                 ' For any other country StateId is forced to 0 and the state is saved as free text
                 ' in StateDetail, the column that ModifyDirectorList reads back for those
                 ' countries.
                 ClsObj_DirectMas.Data_AddressD.StateId = 0
-                ClsObj_DirectMas.Data_AddressD.StateDetail = CType(cmbStateName.Text.Trim, String)
-                ClsObj_DirectMas.Data_AddressD.District = CType(cmbDistrict.Text.Trim, String)
+                ClsObj_DirectMas.Data_AddressD.StateDetail = cmbStateName.Text.Trim
+                ClsObj_DirectMas.Data_AddressD.District = cmbDistrict.Text.Trim
                 If cmbCounteryName.SelectedIndex >= 0 Then
                     ClsObj_DirectMas.Data_AddressD.CountryID = CType(MasterClass.NullToBlank(cmbCounteryName.ItemData(cmbCounteryName.SelectedIndex)), Integer)
                 End If
