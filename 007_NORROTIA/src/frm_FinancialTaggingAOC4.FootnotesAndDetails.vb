@@ -118,7 +118,7 @@ Partial Public Class frm_FinancialTaggingAOC4
                 ' The element name is trimmed and its single quotes are doubled. For example,
                 ' a'b becomes 'a''b' in the Select filter, so the quote does not end the
                 ' string literal.
-                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value)).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmv)
+                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmv)
             End If
         End If
 
@@ -156,7 +156,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         If Me.mng IsNot Nothing Then
             If Me.mng.Tables(Amendmentkey) IsNot Nothing Then
 
-                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value)).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmw)
+                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmw)
             End If
         End If
 
@@ -234,7 +234,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         If Me.mng IsNot Nothing Then
             If Me.mng.Tables(Amendmentkey) IsNot Nothing Then
 
-                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value)).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmv)
+                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmv)
 
                 If rows.Length > 0 Then
                     ' Only the first matching row's sheet number is used; it is concatenated
@@ -250,7 +250,7 @@ Partial Public Class frm_FinancialTaggingAOC4
         If Me.mng IsNot Nothing Then
             If Me.mng.Tables(Amendmentkey) IsNot Nothing Then
 
-                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value)).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmw)
+                rows = Me.mng.Tables(Amendmentkey).Select("" & GenElement29 & "='" & CStr(Me.dgvMain.CurrentNode.Cells(GenElement29).Value).Trim.Replace("'", "''") & "' and " & AOFlagF3 & "=" & mmw)
                 If rows.Length > 0 Then
                     previousSheetNo = CInt(rows(0)(GenSheetSrNo) & "")
                 End If
