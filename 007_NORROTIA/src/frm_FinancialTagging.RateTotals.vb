@@ -30,7 +30,6 @@ Partial Public Class frm_FinancialTagging
     Private secondYearFlag As Integer
 
     ''' <summary>SaveStringArray
-    ''' 2017-10-28 Ticket#20170524461 - implement changes first year on XBRL
     ''' </summary>
     Private Sub SaveStringArray()
 
@@ -80,7 +79,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateAU As Double = 0.0
                 Dim RateEU As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateIncludesUnitedKingdomBrasatiaType")
                 ' Every total pairs a base row with its after-adjustments row, and each rate reads
                 ' its own column on both rows: 39 for RateUK, 40 for RateUS, 41 for RateAU and 42
@@ -129,10 +127,8 @@ Partial Public Class frm_FinancialTagging
                     RateEU += GetNumericValue(RateEU2.Cells(42).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
 
-                ' Ticket#20170817147
                 If GetNumericValue(child1.Cells(43).Value) <> RateUK OrElse GetNumericValue(child1.Cells(44).Value) <> RateUS OrElse GetNumericValue(child1.Cells(45).Value) <> RateAU OrElse GetNumericValue(child1.Cells(46).Value) <> RateEU Then
                     ' Reached when any of cells 43 to 46 differs from its sum. The comparison is
                     ' exact on Double, so 0.25 stored against 0.25 computed passes without action,
@@ -182,7 +178,7 @@ Partial Public Class frm_FinancialTagging
                     ' set before this call; amount, year and names are not assigned again.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
@@ -190,7 +186,7 @@ Partial Public Class frm_FinancialTagging
                     ' ids are positive, two link records follow the yearly pair.
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -220,7 +216,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateAU As Double = 0.0
                 Dim RateEU As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateIncludesUnitedKingdomBrasatiaType")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("RateIncludesUnitedKingdomBrasatiaTypeAfterAdjustments")
@@ -264,7 +259,6 @@ Partial Public Class frm_FinancialTagging
                     RateEU += GetNumericValue(RateEU2.Cells(54).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
                 If GetNumericValue(child1.Cells(55).Value) <> RateUK OrElse GetNumericValue(child1.Cells(56).Value) <> RateUS OrElse GetNumericValue(child1.Cells(57).Value) <> RateAU OrElse GetNumericValue(child1.Cells(58).Value) <> RateEU Then
                     ' Any mismatch among cells 55 to 58 marks the run as needing Insert and
@@ -305,14 +299,14 @@ Partial Public Class frm_FinancialTagging
                     ' GetAttributeAndChildIdByBottomId.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     ' The child link is added only when childId is above zero.
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -337,7 +331,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateAU As Double = 0.0
                 Dim RateEU As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateIncludesUnitedKingdomBrasatiaType")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("RateIncludesUnitedKingdomBrasatiaTypeAfterAdjustments")
@@ -381,9 +374,7 @@ Partial Public Class frm_FinancialTagging
                     RateEU += GetNumericValue(RateEU2.Cells(66).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
-                ' Ticket#20170817147
                 If GetNumericValue(child1.Cells(67).Value) <> RateUK OrElse GetNumericValue(child1.Cells(68).Value) <> RateUS OrElse GetNumericValue(child1.Cells(69).Value) <> RateAU OrElse GetNumericValue(child1.Cells(70).Value) <> RateEU Then
                     ' A difference in any of cells 67 to 70 rewrites all four and queues the
                     ' records.
@@ -421,13 +412,13 @@ Partial Public Class frm_FinancialTagging
                     ' earlier blocks.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -453,7 +444,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateUK As Double = 0.0
                 Dim RateUS As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("LowerLimitOfRange")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("UpperLimitOfRange")
@@ -476,7 +466,6 @@ Partial Public Class frm_FinancialTagging
                     RateUS += GetNumericValue(RateUK2.Cells(76).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
                 If GetNumericValue(child1.Cells(77).Value) <> RateUK OrElse GetNumericValue(child1.Cells(78).Value) <> RateUS Then
                     ' Set when cell 77 or 78 differs from its total. Both cells are then rewritten
@@ -513,13 +502,13 @@ Partial Public Class frm_FinancialTagging
                     ' lookup.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -546,7 +535,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateNegUK As Double = 0.0
                 Dim RateNegUS As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateBandOneGrossAssetsBrasatiaType")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("RateBandOneGrossAssetsBrasatiaTypeNotOverFiveMillionConvertedToGBP")
@@ -590,7 +578,6 @@ Partial Public Class frm_FinancialTagging
                     RateNegUS = GetNumericValue(RateNegUS1.Cells(86).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
                 If GetNumericValue(child1.Cells(87).Value) <> RateUK OrElse GetNumericValue(child1.Cells(88).Value) <> RateUS OrElse GetNumericValue(child1.Cells(89).Value) <> RateNegUK OrElse GetNumericValue(child1.Cells(90).Value) <> RateNegUS Then
                     ' Any of cells 87 to 90 differing from its total rewrites all four cells.
@@ -626,14 +613,14 @@ Partial Public Class frm_FinancialTagging
                     ' The page link is added when pageGridId is positive.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     ' The child link is added when childId is positive.
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -642,7 +629,6 @@ Partial Public Class frm_FinancialTagging
         End If
 
 
-        ' Ticket#20170817147
         accountName = oXBRLTag_BrasatiaMinimumLossWillBeIncurred.Value
         ' Sixth block, shaped like the fifth except that RateUK sums only two rows. The totals
         ' read cells 95 to 98, the stored figures are cells 99 to 102, and cells 103 to 106 supply
@@ -659,7 +645,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateNegUK As Double = 0.0
                 Dim RateNegUS As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateBandFourGrossAssetsBrasatiaType")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("RateBandFourGrossAssetsBrasatiaTypeNotOverFiveMillionConvertedToGBP")
@@ -698,7 +683,6 @@ Partial Public Class frm_FinancialTagging
                     RateNegUS = GetNumericValue(RateNegUS1.Cells(98).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
                 If GetNumericValue(child1.Cells(99).Value) <> RateUK OrElse GetNumericValue(child1.Cells(100).Value) <> RateUS OrElse GetNumericValue(child1.Cells(101).Value) <> RateNegUK OrElse GetNumericValue(child1.Cells(102).Value) <> RateNegUS Then
                     ' A difference in any of cells 99 to 102 rewrites the four cells and queues
@@ -736,13 +720,13 @@ Partial Public Class frm_FinancialTagging
                     ' Link records are added under the same positive-id tests.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -765,7 +749,6 @@ Partial Public Class frm_FinancialTagging
                 Dim RateUK As Double = 0.0
                 Dim RateUS As Double = 0.0
 
-                ' *** Start: code added for Ticket#20170524433
 
                 Dim RateUK1 As TreeGridNode = GetChildNodeByName("RateBandFourNegativeIfLossWillBeIncurredBrasatiaType")
                 Dim RateUK2 As TreeGridNode = GetChildNodeByName("RateBandFourNegativeIfLossWillBeIncurredBrasatiaTypeNotOverFiveMillionConvertedToGBP")
@@ -786,10 +769,8 @@ Partial Public Class frm_FinancialTagging
                     RateUS = GetNumericValue(RateUS1.Cells(109).Value)
                 End If
 
-                ' *** End: code added for Ticket#20170524433
 
 
-                ' Ticket#20170817147
                 If GetNumericValue(child1.Cells(111).Value) <> RateUK OrElse GetNumericValue(child1.Cells(112).Value) <> RateUS Then
                     ' A difference in cell 111 or 112 rewrites both cells and queues the records.
                     updateActionPerformed = True
@@ -824,13 +805,13 @@ Partial Public Class frm_FinancialTagging
                     ' Insert below.
                     If pageGridId > 0 Then
                         stringTagBll.Data_finTag.ID = pageGridId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_PAGE
                         stringTagBll.AddfinTag()
                     End If
 
                     If childId > 0 Then
                         stringTagBll.Data_finTag.ID = childId
-                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD ' Ticket#20170112128
+                        stringTagBll.Data_finTag.FlagN1 = GRDTYP_CHILD
                         stringTagBll.AddfinTag()
                     End If
                 End If
@@ -842,7 +823,6 @@ Partial Public Class frm_FinancialTagging
         ' Runs once, after all seven blocks. If no cell changed, nothing is written and the grid
         ' is not rebound.
         If updateActionPerformed Then
-            ' Ticket#20170112128
             Dim wtexceptionNew As BrasatiaException.BrasatiaException
             ' A fresh holder is passed to Insert, which reports failure by returning False. The
             ' message shown in that case comes from the holder's DatabaseError.
