@@ -1,4 +1,4 @@
-' Members that frm_FormGNL2 uses and no piece declares (round 2, r2b), written from their callers.
+' Members that frm_FormGNL2 uses and no piece declares, written from their callers.
 ' Where nothing shows what a step does, its body is empty and says so.
 Partial Public Class frm_FormGNL2
 
