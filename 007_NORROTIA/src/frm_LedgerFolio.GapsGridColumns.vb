@@ -1,7 +1,7 @@
-' Members that frm_LedgerFolio uses and no piece declares (round 2, r2b), written from their callers.
+' Members that frm_LedgerFolio uses and no piece declares, written from their callers.
 Partial Class frm_LedgerFolio
     ' Ledger grid columns, in the designer's order: tick, name, amount per share, folio, quantity,
-    ' certificate, distinctive numbers, id (GvColNo1, 2, 4, 5 and 8 stand in frm_LedgerFolio.GapsP2.vb).
+    ' certificate, distinctive numbers, id (GvColNo1, 2, 4, 5 and 8 stand in frm_LedgerFolio.GapsTableNames.vb).
     Private Const GvColNo3 As Integer = 2
     Private Const GvColNo6 As Integer = 5
     Private Const GvColNo7 As Integer = 6
