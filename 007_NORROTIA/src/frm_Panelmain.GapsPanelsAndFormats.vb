@@ -1,4 +1,4 @@
-' Members that frm_Panelmain uses and no piece declares (round 2, r2b), written from their callers.
+' Members that frm_Panelmain uses and no piece declares, written from their callers.
 Partial Public Class frm_Panelmain
 
     ''' <summary>The bookmark panel opened beside the template (frm_TempMaslist opens it), if any.</summary>
