@@ -1,4 +1,4 @@
-' Round 2 (r2b): names other screens give this panel's parts: its document tabs (tbcDocsCont,
+' Names other screens give this panel's parts: its document tabs (tbcDocsCont,
 ' frm_ExtractMinutBM; DocumentPanel, frm_BoardMeeting) and the document control holding the template (XDoc, frm_PanelleftBM).
 Partial Class frm_PanelmainBM
     Friend ReadOnly Property DocTab As TabControl
