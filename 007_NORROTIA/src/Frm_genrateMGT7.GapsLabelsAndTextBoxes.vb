@@ -1,4 +1,4 @@
-' Controls the pieces of Frm_genrateMGT7 fill and read and no piece declares (round 2, r2b);
+' Controls the pieces of Frm_genrateMGT7 fill and read and no piece declares;
 ' created with the form (As New), like the other pieces' gaps.
 Partial Class Frm_genrateMGT7
     Friend lblText1 As New Label
