@@ -152,7 +152,7 @@ Partial Public Class Frm_PrefanceShareCapital_MGT_7
         ' numeric Id. For example, box tag "12" and panel tag "34" give 1234. A joined value that
         ' is not numeric makes CType throw InvalidCastException.
         Me.ffk.Id = CType(txt.Tag + Pnl_Tag, Long)
-        Me.ffk.DataInput = CType(txt.Text, String)
+        Me.ffk.DataInput = txt.Text
         ' The panel tag is stored twice: once inside the Id and once on its own in TagId.
         Me.ffk.TagId = Pnl_Tag
         Me.ffk.Fyear = Me.ffg
