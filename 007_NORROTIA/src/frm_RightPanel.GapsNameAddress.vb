@@ -1,4 +1,4 @@
-' Round 2 (r2b): the company's name-and-address line as the panel last built it.
+' The company's name-and-address line as the panel last built it.
 Partial Class frm_RightPanel
     Friend NameAddress As String = ""
 End Class

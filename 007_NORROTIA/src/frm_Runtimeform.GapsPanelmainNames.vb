@@ -1,4 +1,4 @@
-' Names frm_Panelmain uses for this form's members (round 2, r2b): joins to what the form holds.
+' Names frm_Panelmain uses for this form's members: joins to what the form holds.
 Partial Class frm_Runtimeform
 
     ''' <summary>Where the built controls go: the tab the save loop reads.</summary>

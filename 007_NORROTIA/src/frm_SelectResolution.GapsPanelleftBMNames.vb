@@ -1,5 +1,5 @@
-' Names frm_PanelleftBM uses for this dialog's result (round 2, r2c): joins to pm_Change, pm_RP_Name, pm_RP_ID
-' (as the GapsR2a and GapsR2b pieces do for frm_PanelleftMinut and frm_Panelleft).
+' Names frm_PanelleftBM uses for this dialog's result: joins to pm_Change, pm_RP_Name, pm_RP_ID
+' (as the GapsPanelleftMinutNames and GapsPanelleftNames pieces do for frm_PanelleftMinut and frm_Panelleft).
 Partial Class frm_SelectResolution
 
     ''' <summary>True once a resolution was picked (pm_Change).</summary>

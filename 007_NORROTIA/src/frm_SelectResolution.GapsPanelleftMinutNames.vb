@@ -1,5 +1,5 @@
-' Names frm_PanelleftMinut uses for this dialog's result (round 2, r2a): joins to pm_Change, pm_RP_Name, pm_RP_ID
-' (as frm_SelectResolution.GapsR2b.vb does for frm_Panelleft).
+' Names frm_PanelleftMinut uses for this dialog's result: joins to pm_Change, pm_RP_Name, pm_RP_ID
+' (as frm_SelectResolution.GapsPanelleftNames.vb does for frm_Panelleft).
 Partial Class frm_SelectResolution
 
     ''' <summary>True once a resolution was picked (pm_Change).</summary>

@@ -1,4 +1,4 @@
-' Names frm_Panelleft uses for this dialog's result (round 2, r2b): joins to pm_Change, pm_RP_Name, pm_RP_ID.
+' Names frm_Panelleft uses for this dialog's result: joins to pm_Change, pm_RP_Name, pm_RP_ID.
 Partial Class frm_SelectResolution
 
     ''' <summary>True once a resolution was picked (pm_Change).</summary>

@@ -1,4 +1,4 @@
-' Round 2 (r2b): members frm_ShareFolioSetting uses and no piece declares, written from their callers.
+' Members frm_ShareFolioSetting uses and no piece declares, written from their callers.
 Partial Class frm_ShareFolioSetting
     ''' <summary>The company the settings belong to (the BLL calls take it as compId).</summary>
     Private NotInheritable Class glo
