@@ -10,7 +10,7 @@ Partial Class Frm_ShareHolding
     ''' <summary>
     ''' First of the first total's fourteen addends, which run through __n0d95dedc99951bc847fe9999
     ''' in summation order. The ten from __n0d8956e2d0bb1d75564b4539 on have TextChanged handlers
-    ''' here; the first four are watched in the .11 piece.
+    ''' here; the first four are watched in the CategoryTotals piece.
     ''' </summary>
     Friend WithEvents __n36a9e7f1c95b82ffb99743e0 As System.Windows.Forms.TextBox
     Friend WithEvents __ne4c4dc8820db4972223043f6 As System.Windows.Forms.TextBox
