@@ -95,13 +95,13 @@ Partial Public Class frm_SubsidiaryNew
     ''' </summary>
     Private Function IsValidate() As Boolean
         Dim boolval As Boolean = False
-        If CType(txt_CIN.Text.Trim.Length, Integer) = 0 Then
+        If txt_CIN.Text.Trim.Length = 0 Then
             MessageBox.Show("Please Enter CIN", gblPRODUCT_NAME, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txt_CIN.Focus()
         ElseIf (txt_CIN.Text.Trim.Length = 21) = False And (txt_CIN.Text.Trim.Length = 0) = False Then
             MessageBox.Show("Please Enter Valid Company Identification Number[CIN], and Length Should be 21 Digit.", gblPRODUCT_NAME, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txt_CIN.Focus()
-        ElseIf CType(txt_CompName.Text.Trim.Length, Integer) = 0 Then
+        ElseIf txt_CompName.Text.Trim.Length = 0 Then
             MessageBox.Show("Please Enter Company Name", gblPRODUCT_NAME, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txt_CompName.Focus()
         ElseIf cmb_Section.SelectedIndex = -1 Then
@@ -234,7 +234,7 @@ Partial Public Class frm_SubsidiaryNew
     Private Sub dblCLick()
         ' Reads the Id from the hidden first column of the first selected row, so a row must be
         ' selected. The text is converted to Integer on assignment.
-        EditCompanyid = CType(lvw.SelectedItems(0).Text, String)
+        EditCompanyid = lvw.SelectedItems(0).Text
         SubsidiaryComp_BLL = New SubsidiaryComp_BLL
         ds = SubsidiaryComp_BLL.GetCompList(sqlConnectionString, EditCompanyid)
         SubsidiaryComp_BLL = Nothing
@@ -291,7 +291,7 @@ Partial Public Class frm_SubsidiaryNew
             Dim dlgres As DialogResult
             Dim id As Integer
 
-            id = CType(lvw.SelectedItems(0).SubItems(0).Text, String)
+            id = lvw.SelectedItems(0).SubItems(0).Text
             ' OK is the default button, so pressing Enter confirms the delete.
             dlgres = MessageBox.Show(DeleteMSg, gblPRODUCT_NAME, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
 
