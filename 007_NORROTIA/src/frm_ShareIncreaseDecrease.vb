@@ -113,7 +113,7 @@ Partial Public Class frm_ShareIncreaseDecrease
                             cmb_ShareValChangeType.SelectedIndex = Declaration.OneConst
                         End If
 
-                        txt_IncreaseOrDecreaseVal.Text = CType(UtilityCSB.ToString(drSIDDetail(Declaration.ZeroConst).Item(Declaration.IncreaseOrDecreaseValStr)), String)
+                        txt_IncreaseOrDecreaseVal.Text = UtilityCSB.ToString(drSIDDetail(Declaration.ZeroConst).Item(Declaration.IncreaseOrDecreaseValStr))
                         ' Switching the caption marks the form as editing an existing record.
                         btn_save.Text = Declaration.UpdateButtonText
                     End If
