@@ -4,7 +4,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>ADT-1 as MdiMain.7's launcher opens it, and its add-auditor dialog.</summary>
+    ''' <summary>ADT-1 as MdiMain.EFormLaunchers's launcher opens it, and its add-auditor dialog.</summary>
     Public Class Adt1Tests
         Inherits EFormTestBase
 

@@ -4,7 +4,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>DPT-3, opened as MdiMain.7's launcher opens it on an empty database.</summary>
+    ''' <summary>DPT-3, opened as MdiMain.EFormLaunchers's launcher opens it on an empty database.</summary>
     Public Class Dpt3Tests
         Inherits EFormTestBase
 

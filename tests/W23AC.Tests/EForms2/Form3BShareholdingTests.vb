@@ -3,7 +3,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>The MGT-7 shareholding pattern (Mdimain.9's launcher) and Form 3B (MdiMain.7's).</summary>
+    ''' <summary>The MGT-7 shareholding pattern (Mdimain.FormLaunchers's launcher) and Form 3B (MdiMain.EFormLaunchers's).</summary>
     Public Class Form3BShareholdingTests
         Inherits EFormTestBase
 

@@ -3,7 +3,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>The INC-29 screens, opened as their launchers (Mdimain.9) open them.</summary>
+    ''' <summary>The INC-29 screens, opened as their launchers (Mdimain.FormLaunchers) open them.</summary>
     Public Class Inc29Tests
         Inherits EFormTestBase
 

@@ -3,7 +3,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>MBP-1, opened as MdiMain.7's launcher opens a new notice and, once saved, its chooser.</summary>
+    ''' <summary>MBP-1, opened as MdiMain.EFormLaunchers's launcher opens a new notice and, once saved, its chooser.</summary>
     Public Class Mbp1Tests
         Inherits EFormTestBase
 

@@ -4,13 +4,13 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>MGT-15, opened as Mdimain.9's launcher opens it.</summary>
+    ''' <summary>MGT-15, opened as Mdimain.FormLaunchers's launcher opens it.</summary>
     Public Class Mgt15Tests
         Inherits EFormTestBase
 
         <Fact>
         Public Sub Mgt15SavesForTheCompanyAndYearShowsItAgainAndWritesItsXml()
-            ' As Mdimain.9's launcher does: the option is sent before the screen is shown.
+            ' As Mdimain.FormLaunchers's launcher does: the option is sent before the screen is shown.
             Dim f As New FormMGT_15vb
             f.SendOption(0)
             Open(f)

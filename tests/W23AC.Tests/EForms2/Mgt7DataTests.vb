@@ -3,7 +3,7 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>The MGT-7 data screens, opened as Mdimain.9's launchers open them.</summary>
+    ''' <summary>The MGT-7 data screens, opened as Mdimain.FormLaunchers's launchers open them.</summary>
     Public Class Mgt7DataTests
         Inherits EFormTestBase
 
