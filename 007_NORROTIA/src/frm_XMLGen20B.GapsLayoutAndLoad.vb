@@ -1,6 +1,6 @@
 ' More members that frm_XMLGen20B uses and no piece declares, written from their callers.
 Partial Public Class frm_XMLGen20B
-    ''' <summary>Creates the controls: the designer routine of this form is ifm (frm_XMLGen20B.2.vb).</summary>
+    ''' <summary>Creates the controls: the designer routine of this form is ifm (frm_XMLGen20B.Controls.vb).</summary>
     Private Sub InitializeComponent()
         ifm()
         Place20B()
