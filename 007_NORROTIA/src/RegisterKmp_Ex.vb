@@ -888,7 +888,7 @@ Public Class RegisterKmp_Ex
     Private Sub btn_print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_print.Click
         If cmb_NameOfDir.SelectedIndex >= 0 Then
             Dim frmx As New Frm_PrintKmpvb
-            frmx.sendoption(CStr(cmb_NameOfDir.Text), CInt(cmb_NameOfDir.ItemData(cmb_NameOfDir.SelectedIndex)))
+            frmx.sendoption(cmb_NameOfDir.Text, CInt(cmb_NameOfDir.ItemData(cmb_NameOfDir.SelectedIndex)))
             Dim myx122Result As System.Windows.Forms.DialogResult = frmx.ShowDialog()
             frmx = Nothing
         Else
