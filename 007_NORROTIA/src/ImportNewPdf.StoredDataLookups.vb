@@ -209,9 +209,9 @@ Partial Public Class ImportNewPdf
                 cmobj.Data_CompanyMaster.TypeOfcomppany = "Unlimited"
                 ' Any class other than the public and private constants, including an empty one,
                 ' falls to the government-company value.
-                If CType(objwmdclass.Class_of_Company, String).ToString = Str_Class_of_Company_Public Then
+                If objwmdclass.Class_of_Company.ToString = Str_Class_of_Company_Public Then
                     cmobj.Data_CompanyMaster.FlagC9 = Str_Class_of_Company_Public_Value
-                ElseIf CType(objwmdclass.Class_of_Company, String).ToString = Str_Class_of_Company_Private Then
+                ElseIf objwmdclass.Class_of_Company.ToString = Str_Class_of_Company_Private Then
                     cmobj.Data_CompanyMaster.FlagC9 = Str_Class_of_Company_Private_Value
                 Else
                     cmobj.Data_CompanyMaster.FlagC9 = Str_Class_of_Company_Private_GovtCompany_Value
@@ -228,27 +228,27 @@ Partial Public Class ImportNewPdf
                 ' The category is trimmed and lowercased, and any of the three government
                 ' categories also sets FlagN12 to 1. Other categories leave Statepurofcomp and
                 ' FlagN12 unassigned.
-                If CType(objwmdclass.Company_Category, String).Trim.ToLower = Str_Company_Category_StateGovtCompany.ToLower Then
+                If objwmdclass.Company_Category.Trim.ToLower = Str_Company_Category_StateGovtCompany.ToLower Then
                     cmobj.Data_CompanyMaster.Statepurofcomp = Str_Company_Category_StateGovtCompany_value
                     cmobj.Data_CompanyMaster.FlagN12 = 1
-                ElseIf CType(objwmdclass.Company_Category, String).Trim.ToLower = Str_Company_Category_CenteralGovtCompany.ToLower Then
+                ElseIf objwmdclass.Company_Category.Trim.ToLower = Str_Company_Category_CenteralGovtCompany.ToLower Then
                     cmobj.Data_CompanyMaster.Statepurofcomp = Str_Company_Category_CenteralGovtCompany_Value
                     cmobj.Data_CompanyMaster.FlagN12 = 1
-                ElseIf CType(objwmdclass.Company_Category, String).Trim.ToLower = Str_Company_Category_OtherGovtCompany.ToLower Then
+                ElseIf objwmdclass.Company_Category.Trim.ToLower = Str_Company_Category_OtherGovtCompany.ToLower Then
                     cmobj.Data_CompanyMaster.Statepurofcomp = Str_Company_Category_OtherGovtCompany_value
                     cmobj.Data_CompanyMaster.FlagN12 = 1
                 End If
                 ' The first matching subcategory wins; an unmatched one leaves Subcatofcomp
                 ' unassigned.
-                If CType(objwmdclass.Company_SubCategory, String).Trim.ToLower = Str_Indian_Non_Government_Company.ToLower Then
+                If objwmdclass.Company_SubCategory.Trim.ToLower = Str_Indian_Non_Government_Company.ToLower Then
                     cmobj.Data_CompanyMaster.Subcatofcomp = Str_Indian_Non_Government_Company_value
-                ElseIf CType(objwmdclass.Company_SubCategory, String).Trim.ToLower = Str_Guarantee_Comp_Grtd_by_Shares.ToLower Then
+                ElseIf objwmdclass.Company_SubCategory.Trim.ToLower = Str_Guarantee_Comp_Grtd_by_Shares.ToLower Then
                     cmobj.Data_CompanyMaster.Subcatofcomp = Str_Guarantee_Comp_Grtd_by_Shares_value
-                ElseIf CType(objwmdclass.Company_SubCategory, String).Trim.ToLower = Str_Company_SubCategory_Subsidiary.ToLower Then
+                ElseIf objwmdclass.Company_SubCategory.Trim.ToLower = Str_Company_SubCategory_Subsidiary.ToLower Then
                     cmobj.Data_CompanyMaster.Subcatofcomp = Str_Guarantee_Comp_Grtd_by_Shares_Unimited_Value
-                ElseIf CType(objwmdclass.Company_SubCategory, String).Trim.ToLower = Kcompty_0.ToLower Then
+                ElseIf objwmdclass.Company_SubCategory.Trim.ToLower = Kcompty_0.ToLower Then
                     cmobj.Data_CompanyMaster.Subcatofcomp = Kcompty_01value
-                ElseIf CType(objwmdclass.Company_SubCategory, String).Trim.ToLower = Kcompty_1_1.ToLower Then
+                ElseIf objwmdclass.Company_SubCategory.Trim.ToLower = Kcompty_1_1.ToLower Then
                     cmobj.Data_CompanyMaster.Subcatofcomp = Kcompty_11
                 End If
 
@@ -284,8 +284,8 @@ Partial Public Class ImportNewPdf
                 Dim statenew As Integer = 0
                 Dim NewCountry As Integer = 0
                 '17 Jan 2012
-                statenew = FindBit(CType(objwmdclass.State, String))
-                NewCountry = FindBitCountry(CType(objwmdclass.Country, String))
+                statenew = FindBit(objwmdclass.State)
+                NewCountry = FindBitCountry(objwmdclass.Country)
                 ' For country 1 the resolved state id is stored; for any other country the state
                 ' becomes Kother_22 and the state text goes into StateDetail.
                 If NewCountry = 1 Then
@@ -293,7 +293,7 @@ Partial Public Class ImportNewPdf
                     cmobj.Data_AddressReg.CountryID = NewCountry
                 Else
                     cmobj.Data_AddressReg.StateId = Kother_22
-                    cmobj.Data_AddressReg.StateDetail = GetStateDetail(CType(objwmdclass.State, String))
+                    cmobj.Data_AddressReg.StateDetail = GetStateDetail(objwmdclass.State)
                     cmobj.Data_AddressReg.CountryID = NewCountry
                 End If
                 cmobj.AddRegisterofficeAdd()
@@ -350,7 +350,7 @@ Partial Public Class ImportNewPdf
         Dim ret As String = ""
         Dim nodeImpoSubsid As XmlNodeList = xmlDoc.GetElementsByTagName(ColumnName)
         If nodeImpoSubsid.Count > 0 Then
-            ret = CType(nodeImpoSubsid.Item(0).InnerText, String)
+            ret = nodeImpoSubsid.Item(0).InnerText
         End If
         Return ret
     End Function
@@ -362,7 +362,7 @@ Partial Public Class ImportNewPdf
         Dim ret As String = ""
         Dim nodeImpoSubsid As XmlNodeList = xmlDoc.GetElementsByTagName(ColumnName)
         If nodeImpoSubsid.Count > 0 Then
-            ret = CType(nodeImpoSubsid.Item(0).InnerText, String).Replace(",", "")
+            ret = nodeImpoSubsid.Item(0).InnerText.Replace(",", "")
         End If
         Return ret
     End Function
