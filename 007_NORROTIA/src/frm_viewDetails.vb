@@ -351,7 +351,7 @@ ByVal CYearNoteId As Integer, ByVal PrevYearNoteId As Integer, ByVal prvYearIndi
 
                             ' Matching compares the trimmed text of Cells(0) with the prior-year
                             ' row's trimmed Label2.
-                            If CType(W23ACWebControl.FormUtility.convertNullToEmptyString(.Cells(0).Value).Trim, String) = CType(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")).Trim, String) Then
+                            If W23ACWebControl.FormUtility.convertNullToEmptyString(.Cells(0).Value).Trim = W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")).Trim Then
 
                                 If Not CurRowHash.Contains(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")) & "-" & CType(i, String)) Then
                                     CurRowHash.Add(W23ACWebControl.FormUtility.convertNullToEmptyString(row("Label2")) & "-" & CType(i, String), "")
