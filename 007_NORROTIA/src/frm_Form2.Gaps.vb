@@ -132,7 +132,7 @@ Partial Class frm_Form2
     Friend txtGroupJ1 As New TextBox
     Friend txtGroupJ2 As New TextBox
     Friend txtGroupJ3 As New TextBox
-    ' The cash and non-cash allotment rows go to the business object of the save (the grid readers of frm_Form2.6.vb).
+    ' The cash and non-cash allotment rows go to the business object of the save (the grid readers of frm_Form2.GridReading.vb).
     Friend Sub AddForm2_2(ParamArray args() As Object)
         Form2_BLLObj = bll
         GetDataFromGridcntrl_Shares()
