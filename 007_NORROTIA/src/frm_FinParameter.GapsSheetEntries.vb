@@ -1,4 +1,4 @@
-' Members that frm_FinParameter uses and no piece declares (round 2, r2b), written from their callers.
+' Members that frm_FinParameter uses and no piece declares, written from their callers.
 Partial Public Class frm_FinParameter
 
     ''' <summary>The working financial year and the company whose parameters are kept.</summary>

@@ -1,4 +1,4 @@
-' Round 2 (r2b): frm_Form18's checks pass the message-box buttons and icon as whole numbers, which
+' frm_Form18's checks pass the message-box buttons and icon as whole numbers, which
 ' fits two of the framework's Show overloads equally; this class takes them as the message box's
 ' buttons and icon and hands every call on to System.Windows.Forms.MessageBox.
 Partial Public Class frm_Form18

@@ -1,5 +1,5 @@
-' Controls and members that the pieces of frm_Form2 use and no piece declares (round 2, r2b).
-' The __n controls are the ones frm_Form2.7's fillers (kux/kuw/kuy/kuz/kva) pair: the first of each
+' Controls and members that the pieces of frm_Form2 use and no piece declares.
+' The __n controls are the ones the fillers in frm_Form2.StoredValueFill.vb (kux/kuw/kuy/kuz/kva) pair: the first of each
 ' pair is the Label whose Tag gives the row key, the second the control its overload takes.
 Partial Class frm_Form2
     Friend __n047da525b8931691a621d885 As New Label
