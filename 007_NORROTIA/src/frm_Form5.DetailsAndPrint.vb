@@ -192,13 +192,13 @@ Partial Public Class frm_Form5
             ' the wait form and shows its message.
             If W23ACDUTIL.Onlinevalidate("SH 7 (BS)", "SH7", "SH7") Then
                 frml.Close()
-                Dim sdd As DialogResult = MessageBox.Show("Zip file successfully generated")
+                MessageBox.Show("Zip file successfully generated")
             End If
             Application.DoEvents()
             frml.Dispose()
         Catch ex As Exception
             If frml IsNot Nothing Then frml.Close()
-            Dim res As DialogResult = MessageBox.Show(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class

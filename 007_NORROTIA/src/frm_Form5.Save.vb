@@ -178,7 +178,7 @@ Partial Public Class frm_Form5
             ckp.Close()
             Application.DoEvents()
             ' Shows the database error text collected in ckr during Insert.
-            Dim abog As DialogResult = MessageBox.Show(ckr.DatabaseError, A.dy.vvc, CType(A.j.re(96728), MessageBoxButtons), CType(A.j.re(96732), MessageBoxIcon))
+            MessageBox.Show(ckr.DatabaseError, A.dy.vvc, CType(A.j.re(96728), MessageBoxButtons), CType(A.j.re(96732), MessageBoxIcon))
         End If
 
         ' Cleanup runs on both branches; the wait window was already closed above and is disposed
