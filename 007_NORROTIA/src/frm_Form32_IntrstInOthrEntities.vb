@@ -355,7 +355,7 @@ Public Class frm_Form32_IntrstInOthrEntities
         For i As Integer = 1 To grd_InterestDetails.Rows.Count - 1
             If grd_InterestDetails.Item(0, i).Value = True Then rows = rows + 1
             If rows = 2 Then
-                Dim str_message As DialogResult = MessageBox.Show("All Row Flag True", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("All Row Flag True", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Item(0, i).Style.BackColor = Color.Red
                 grd_InterestDetails.Focus()
                 Exit Function
@@ -373,28 +373,28 @@ Public Class frm_Form32_IntrstInOthrEntities
             ' The company name may be empty, but a non-empty name must have at least 5 characters
             ' after trimming: "ABCD" fails and "ABCDE" passes.
             If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(2).Value, StrConvEncKey).ToString.Trim.Length > 0 And CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(2).Value, StrConvEncKey).ToString.Trim.Length < 5 Then
-                Dim str_message As DialogResult = MessageBox.Show("Name of the Company is less than 5 char", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Name of the Company is less than 5 char", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Rows(i).Cells(2).Style.BackColor = Color.Red
                 grd_InterestDetails.Focus()
                 Exit Function
             End If
 
             If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(3).Value, StrConvEncKey).ToString.Trim.Length = 0 Then
-                Dim str_message As DialogResult = MessageBox.Show("Please enter Designation of the Director in Other Company", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter Designation of the Director in Other Company", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Rows(i).Cells(3).Style.BackColor = Color.Red
                 grd_InterestDetails.Focus()
                 Exit Function
             End If
 
             If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(4).Value, StrConvEncKey).ToString.Trim.Length = 0 Then
-                Dim str_message As DialogResult = MessageBox.Show("Please enter  valid Shareholding in number of shares as a proportion of the total shareholding ", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter  valid Shareholding in number of shares as a proportion of the total shareholding ", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Rows(i).Cells(4).Style.BackColor = Color.Red
                 grd_InterestDetails.Focus()
                 Exit Function
             End If
 
             If CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey).ToString.Trim.Length = 0 Then
-                Dim str_message As DialogResult = MessageBox.Show("Please enter Interest held (as a %)", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter Interest held (as a %)", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 grd_InterestDetails.Rows(i).Cells(5).Style.BackColor = Color.Red
                 grd_InterestDetails.Focus()
                 Exit Function
@@ -405,7 +405,7 @@ Public Class frm_Form32_IntrstInOthrEntities
                     ' The percentage text must be numeric and is converted to a number: "150"
                     ' and "1..2" fail and "100" passes.
                     If Not IsNumeric(CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey)) OrElse CDbl(CommonFun.Decrypt(grd_InterestDetails.Rows(i).Cells(5).Value, StrConvEncKey)) > 100 Then
-                        Dim str_message As DialogResult = MessageBox.Show("Please Enter Valid Change within the Companies (as a percentage)", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Please Enter Valid Change within the Companies (as a percentage)", Msg_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         grd_InterestDetails.Rows(i).Cells(5).Style.BackColor = Color.Red
                         grd_InterestDetails.Focus()
                         Exit Function
