@@ -54,7 +54,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             ' Fails when the allotment date is earlier than the chk_LiabAcc date; equal dates
             ' pass.
             If RelAllotmentDate < AllotmentFinacialYr Then
-                Dim dlgta As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(604047).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(604047).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 ' Unticking the box means the next call skips this comparison until the user ticks
                 ' it again and picks a date.
                 chk_LiabAcc.Checked = False
@@ -66,7 +66,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         ' Checked is Boolean, and False compares equal to 0, so this fires only when none of the
         ' four security types is ticked.
         If chk_ItAs.Checked = 0 And chk_UnSec.Checked = 0 And chk_Bonds.Checked = 0 And chk_Deben.Checked = 0 Then
-            Dim dfgr As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(604187).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            MessageBox.Show(stm.Get_String_By_BothID(604187).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             chk_ItAs.Focus()
             Return False
 
@@ -76,7 +76,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         ' conversions below never receive an empty field from these three.
         If chk_ItAs.Checked = True Then
             If txtItAsTypeAmount1.Text.Trim.Length = 0 Then
-                Dim dfsh As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(604413).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(604413).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtItAsTypeAmount1.Focus()
                 Return False
             End If
@@ -98,7 +98,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             col3 = CDbl(CheckNull(txtItAsTypeAmount3.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txt_ItAsIssuedCap.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim frhh As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(619758).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(619758).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtItAsTypeAmount3.Text = ""
                 txtItAsTypeAmount3.Focus()
                 Return False
@@ -108,7 +108,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             col3 = CDbl(CheckNull(txt_ItAsTotCap.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txtItAsTypeAmount2.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim frsg As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(605890).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(605890).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_ItAsTotCap.Text = ""
                 txt_ItAsTotCap.Focus()
                 Return False
@@ -123,19 +123,19 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
                 Return False
             End If
             If txtUnSecTypeAmount2.Text.Trim.Length = 0 Then
-                Dim frjj As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(620184).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(620184).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtUnSecTypeAmount2.Focus()
                 Return False
             End If
             If txtUnSecTypeAmount3.Text.Trim.Length = 0 Then
-                Dim frka As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(620358).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(620358).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtUnSecTypeAmount3.Focus()
                 Return False
             End If
             col3 = CDbl(CheckNull(txtUnSecTypeAmount3.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txtUnSecIssuedCap.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim vbsd As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(620580).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(620580).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtUnSecTypeAmount3.Text = ""
                 txtUnSecTypeAmount3.Focus()
                 Return False
@@ -145,7 +145,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             col3 = CDbl(CheckNull(txt_SecAllUnSeCashAmount.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txtUnSecTypeAmount2.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim asda As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(620862).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(620862).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_SecAllUnSeCashAmount.Text = ""
                 txt_SecAllUnSeCashAmount.Focus()
                 Return False
@@ -157,18 +157,18 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         ' other-liability amount capped by txt_FRCDCapylin.
         If chk_Bonds.Checked = True Then
             If txt_FRCDDeb.Text.Trim.Length = 0 Then
-                Dim uiri As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(621110).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(621110).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_FRCDDeb.Focus()
                 Return False
             End If
             If txt_FRCDCapylin.Text.Trim.Length = 0 Then
-                Dim nrfg As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(621296).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(621296).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_FRCDCapylin.Focus()
                 Return False
             End If
 
             If txt_FRCDSuppCapylin.Text.Trim.Length = 0 Then
-                Dim fgfg As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(621464).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(621464).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_FRCDSuppCapylin.Focus()
                 Return False
             End If
@@ -188,7 +188,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             col3 = CDbl(CheckNull(txt_FRCDDebOthLiab.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txt_FRCDCapylin.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim rwyy As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(621956).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(621956).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_FRCDDebOthLiab.Text = ""
                 txt_FRCDDebOthLiab.Focus()
                 Return False
@@ -204,7 +204,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
                 Return False
             End If
             If txt_DebCap.Text.Trim.Length = 0 Then
-                Dim rhfrh As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(611997).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(611997).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_DebCap.Focus()
                 Return False
             End If
@@ -217,7 +217,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
             col3 = CDbl(CheckNull(txt_DebSuppCap.Text.Trim(), stm.Get_String_By_BothID(244543)))
             col4 = CDbl(CheckNull(txt_DebIssuedCap.Text.Trim(), stm.Get_String_By_BothID(244543)))
             If col3 > col4 Then
-                Dim sdgsd As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622358).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(622358).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_DebSuppCap.Text = ""
                 txt_DebSuppCap.Focus()
                 Return False
@@ -236,7 +236,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         ' At least one of the six issued-securities count fields must hold text, whichever
         ' security types are ticked above.
         If txtShareIsu.Text.Trim.Length = 0 And txt_FRCDIsu.Text.Trim.Length = 0 And txtUnSecIsu.Text.Trim.Length = 0 And txt_DebenIsu.Text.Trim.Length = 0 And txt_FRCDOrdShr_Obld.Text.Trim.Length = 0 And txt_Deben_FRCDNewShrObld.Text.Trim.Length = 0 Then
-            Dim xcff As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622578).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            MessageBox.Show(stm.Get_String_By_BothID(622578).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             txtShareIsu.Focus()
             Return False
         End If
@@ -252,7 +252,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         End If
         If txt_FRCDIsu.Text.Trim.Length > 0 Then
             If txt_FRCDIsuCapyl.Text.Trim.Length = 0 Then
-                Dim dasr As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_FRCDIsuCapyl.Focus()
                 Return False
             End If
@@ -261,14 +261,14 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
 
         If txtUnSecIsu.Text.Trim.Length > 0 Then
             If txtUnSecIsuCap.Text.Trim.Length = 0 Then
-                Dim jhkjj As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txtUnSecIsuCap.Focus()
                 Return False
             End If
         End If
         If txt_DebenIsu.Text.Trim.Length > 0 Then
             If txt_DebenIsuCap.Text.Trim.Length = 0 Then
-                Dim hfg As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 txt_DebenIsuCap.Focus()
                 Return False
             End If
@@ -283,7 +283,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         End If
         If txt_Deben_FRCDNewShrObld.Text.Trim.Length > 0 Then
             If txt_Deben_FRCDNewShrObld_cap.Text.Trim.Length = 0 Then
-                Dim wwee As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(stm.Get_String_By_BothID(622699).Replace("''", """"), msgHead, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 txt_Deben_FRCDNewShrObld_cap.Focus()
                 Return False
             End If
@@ -293,11 +293,11 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
         ' group is checked only once the first has one, so a form missing both reports only the
         ' first.
         If RadioButton1.Checked = 0 And RadioButton6.Checked = 0 Then
-            Dim pjsdhj As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622748).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            MessageBox.Show(stm.Get_String_By_BothID(622748).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             RadioButton1.Focus()
             Return False
         ElseIf RadioButton2.Checked = 0 And RadioButton3.Checked = 0 Then
-            Dim pksdg As DialogResult = MessageBox.Show(stm.Get_String_By_BothID(622847).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            MessageBox.Show(stm.Get_String_By_BothID(622847).Replace("''", """"), msgHead, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
             RadioButton2.Focus()
             Return False
         End If
