@@ -33,7 +33,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         ' When this check fails, the To picker is unchecked as well as focused, so its rejected
         ' value no longer counts as entered and the user has to pick the end date again.
         If CalBSR42_To.Checked And lbp > lbq Then
-            Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604047), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Message.GetMessage(604047), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
             CalBSR42_To.Checked = False
             CalBSR42_To.Focus()
             Exit Function
@@ -44,7 +44,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
         ' -1 + 0 = -2, which passes. Only when none of the four Yes buttons is checked is the sum
         ' 0, and then the error is raised. Any number of categories may be chosen at once.
         If rbutBSR43A_Yes.Checked + rbutBSR43B_Yes.Checked + rbutBSR43C_Yes.Checked + rbutBSR43D_Yes.Checked = False Then
-            Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604187), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Message.GetMessage(604187), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
             rbutBSR43A_Yes.Focus()
             Exit Function
         End If
@@ -54,17 +54,17 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' For category A, boxes 1, 12 and 13 must be non-blank after trimming. The limit
             ' checks that follow use 12 and 13 as totals or multipliers.
             If txtBSR43A_1.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604290), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(604290), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43A_1.Focus()
                 Exit Function
             End If
             If txtBSR43A_12.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604413), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(604413), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_12.Focus()
                 Exit Function
             End If
             If txtBSR43A_13.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604557), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(604557), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43A_13.Focus()
                 Exit Function
             End If
@@ -78,7 +78,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' offending box is cleared rather than the total, so the user re-enters the part and
             ' not the total it is measured against.
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604682), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(604682), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_4.Text = ""
                 txtBSR43A_4.Focus()
                 Exit Function
@@ -89,7 +89,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' so a 7 of 450 is rejected and cleared.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43A_8.Text.Trim()) - CalculateChanges.Return_Lib_Math(txtBSR43A_9.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(604904), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(604904), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_7.Text = ""
                 Dim bTES As Boolean = txtBSR43A_7.Focus()
                 Exit Function
@@ -101,7 +101,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' up to 600.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43A_12.Text.Trim()) * CalculateChanges.Return_Lib_Math(txtBSR43A_7.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(605280), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(605280), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_10.Text = ""
                 txtBSR43A_10.Focus()
                 Exit Function
@@ -111,7 +111,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43A_11.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43A_2.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(605650), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(605650), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_11.Text = ""
                 txtBSR43A_11.Focus()
                 Exit Function
@@ -121,7 +121,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43A_14.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43A_13.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(605890), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(605890), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_14.Text = ""
                 txtBSR43A_14.Focus()
                 Exit Function
@@ -133,7 +133,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' passed their own caps.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43A_13.Text.Trim()) - (CalculateChanges.Return_Lib_Math(txtBSR43A_4.Text.Trim()) + CalculateChanges.Return_Lib_Math(txtBSR43A_10.Text.Trim()))
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(606090), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(606090), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43A_15.Text = ""
                 Dim bTES As Boolean = txtBSR43A_15.Focus()
                 Exit Function
@@ -148,17 +148,17 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' For category B, boxes 1, 7 and 8 are required. Box 8 then serves as the total for
             ' several caps below and box 7 as a multiplier.
             If txtBSR43B_1.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(606508), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(606508), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43B_1.Focus()
                 Exit Function
             End If
             If txtBSR43B_7.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(606680), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(606680), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43B_7.Focus()
                 Exit Function
             End If
             If txtBSR43B_8.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(606872), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(606872), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43B_8.Focus()
                 Exit Function
             End If
@@ -167,7 +167,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43B_2.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43B_8.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(607046), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(607046), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43B_2.Text = ""
                 Dim bTES As Boolean = txtBSR43B_2.Focus()
                 Exit Function
@@ -177,7 +177,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43B_3.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43B_5.Text.Trim()) - CalculateChanges.Return_Lib_Math(txtBSR43B_6.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(607316), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(607316), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43B_3.Text = ""
                 txtBSR43B_3.Focus()
                 Exit Function
@@ -188,7 +188,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' uses a value already within its own limit.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43B_7.Text.Trim()) * CalculateChanges.Return_Lib_Math(txtBSR43B_3.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(607740), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(607740), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43B_4.Text = ""
                 Dim bTES As Boolean = txtBSR43B_4.Focus()
                 Exit Function
@@ -221,7 +221,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' block.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43B_8.Text.Trim()) - (CalculateChanges.Return_Lib_Math(txtBSR43B_2.Text.Trim()) + CalculateChanges.Return_Lib_Math(txtBSR43B_4.Text.Trim()))
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(608694), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(608694), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43B_12.Text = ""
                 Dim bTES As Boolean = txtBSR43B_12.Focus()
                 Exit Function
@@ -237,12 +237,12 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' The third Yes button is the one that drives the txtBSR43D boxes. Boxes 4, 10 and 11
             ' are required here, and box 11 acts as the total for several of the caps that follow.
             If txtBSR43D_4.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(609160), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(609160), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_4.Focus()
                 Exit Function
             End If
             If txtBSR43D_10.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(609326), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(609326), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtBSR43D_10.Focus()
                 Exit Function
             End If
@@ -255,7 +255,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43D_6.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43D_11.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(609680), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(609680), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_6.Text = ""
                 Dim bTES As Boolean = txtBSR43D_6.Focus()
                 Exit Function
@@ -266,7 +266,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' in the other categories, though with its own pair of boxes.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43D_9.Text.Trim()) - CalculateChanges.Return_Lib_Math(txtBSR43D_5.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(609944), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(609944), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_8.Text = ""
                 Dim bTES As Boolean = txtBSR43D_8.Focus()
                 Exit Function
@@ -277,7 +277,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' multiplier is already within its limit. For example, 3 × 200 allows up to 600.
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43D_10.Text.Trim()) * CalculateChanges.Return_Lib_Math(txtBSR43D_8.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(610362), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(610362), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_7.Text = ""
                 txtBSR43D_7.Focus()
                 Exit Function
@@ -287,7 +287,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43D_1.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43D_2.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(610774), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(610774), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_1.Text = ""
                 Dim bTES As Boolean = txtBSR43D_1.Focus()
                 Exit Function
@@ -297,7 +297,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtBSR43D_3.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtBSR43D_11.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(611056), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(611056), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtBSR43D_3.Text = ""
                 txtBSR43D_3.Focus()
                 Exit Function
@@ -323,17 +323,17 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' The fourth Yes button drives the txtSRS64 boxes. Boxes 8, 10 and 11 are required,
             ' with box 11 the total and box 10 a multiplier below.
             If txtSRS64_8.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(611758), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(611758), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtSRS64_8.Focus()
                 Exit Function
             End If
             If txtSRS64_10.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(611867), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(611867), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Dim bTES As Boolean = txtSRS64_10.Focus()
                 Exit Function
             End If
             If txtSRS64_11.Text.Trim().Length = 0 Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(611997), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(611997), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_11.Focus()
                 Exit Function
             End If
@@ -342,7 +342,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtSRS64_2.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtSRS64_11.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(612108), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(612108), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_2.Text = ""
                 txtSRS64_2.Focus()
                 Exit Function
@@ -352,7 +352,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtSRS64_3.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtSRS64_5.Text.Trim()) - CalculateChanges.Return_Lib_Math(txtSRS64_6.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(612316), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(612316), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_3.Text = ""
                 Dim bTES As Boolean = txtSRS64_3.Focus()
                 Exit Function
@@ -373,7 +373,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtSRS64_4.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtSRS64_9.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(613034), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(613034), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_4.Text = ""
                 Dim bTES As Boolean = txtSRS64_4.Focus()
                 Exit Function
@@ -383,7 +383,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             lbm = CalculateChanges.Return_Lib_Math(txtSRS64_7.Text.Trim())
             lbn = CalculateChanges.Return_Lib_Math(txtSRS64_11.Text.Trim())
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(613260), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(613260), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_7.Text = ""
                 Dim bTES As Boolean = txtSRS64_7.Focus()
                 Exit Function
@@ -393,7 +393,7 @@ Partial Public Class frm_Form2_SecuritiesAllottedForCash
             ' Box 12 is capped by box 11 less boxes 2 and 1. For example, 900 − (300 + 200) = 400.
             lbn = CalculateChanges.Return_Lib_Math(txtSRS64_11.Text.Trim()) - (CalculateChanges.Return_Lib_Math(txtSRS64_2.Text.Trim()) + CalculateChanges.Return_Lib_Math(txtSRS64_1.Text.Trim()))
             If lbm > lbn Then
-                Dim res As DialogResult = MessageBox.Show(Message.GetMessage(611298), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Message.GetMessage(611298), "W23-ACE", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSRS64_12.Text = ""
                 Dim bTES As Boolean = txtSRS64_12.Focus()
                 Exit Function
