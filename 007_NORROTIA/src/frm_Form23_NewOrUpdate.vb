@@ -163,9 +163,9 @@ Public Class frm_Form23_NewOrUpdate
                             FillListView()
                             wai.Close()
                             Application.DoEvents()
-                            Dim result1 As DialogResult = MessageBox.Show(ENMR.Resource_Err_Info.Form23_05, GlobalVar.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show(ENMR.Resource_Err_Info.Form23_05, GlobalVar.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
-                            Dim result1 As DialogResult = MessageBox.Show(ENMR.Resource_Err_Info.Form23_06, GlobalVar.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(ENMR.Resource_Err_Info.Form23_06, GlobalVar.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                 End If
