@@ -177,7 +177,7 @@ Public Class frm_Form23_DetailsOfResolution
         ' Index 0, the first entry in the combo, and an index of -1 are rejected; pro mode, whose
         ' only entry is "Others", skips this test.
         If isProReso = False AndAlso cmb_PurposeOfPassingReso.SelectedIndex < 1 Then
-            Dim dig As DialogResult = MessageBox.Show("Select 'Purpose Of Passing Reso' information", _
+            MessageBox.Show("Select 'Purpose Of Passing Reso' information", _
                     resources.messages.g_MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim er As Boolean = cmb_PurposeOfPassingReso.Focus
             Exit Function
@@ -190,7 +190,7 @@ Public Class frm_Form23_DetailsOfResolution
 
             If txt_Reso_OtherPurpose.Text.Trim.Length = 0 Then
 
-                Dim dig As DialogResult = MessageBox.Show("Enter 'Other Details' information for 'Purpose Of Passing Reso' ", _
+                MessageBox.Show("Enter 'Other Details' information for 'Purpose Of Passing Reso' ", _
                       resources.messages.g_MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Dim er As Boolean = txt_Reso_OtherPurpose.Focus
                 Exit Function
@@ -199,7 +199,7 @@ Public Class frm_Form23_DetailsOfResolution
 
         ' Subject matter must hold at least one non-blank character.
         If (txt_SubjMatterOfReso.Text.Trim.Length = 0) Then
-            Dim dig As DialogResult = MessageBox.Show("Enter 'Section of Companies Act, 1956' Information ", _
+            MessageBox.Show("Enter 'Section of Companies Act, 1956' Information ", _
                   resources.messages.g_MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim er As Boolean = txt_SubjMatterOfReso.Focus
             Exit Function
