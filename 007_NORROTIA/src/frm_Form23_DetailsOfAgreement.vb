@@ -93,20 +93,20 @@ Public Class frm_Form23_DetailsOfAgreement
         ' The picker shows a checkbox, so an unticked date counts as no date even though Value
         ' always holds one.
         If dtp_DateOfAgreement.Checked = False Then
-            Dim result As DialogResult = MessageBox.Show(ConstMessages.PLEASE_ENTER_DATE_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(ConstMessages.PLEASE_ENTER_DATE_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dtp_DateOfAgreement.Focus()
             Exit Function
         End If
 
 
         If cmb_PurposeOfAgreeemnt.Text.Trim = "" Then
-            Dim result As DialogResult = MessageBox.Show(ConstMessages.PLEASE_ENTER_PURPOSE_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(ConstMessages.PLEASE_ENTER_PURPOSE_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             cmb_PurposeOfAgreeemnt.Focus()
             Exit Function
         End If
 
         If txt_SubjMatterOfAgreemnt.Text.Trim.Length = 0 Then
-            Dim result As DialogResult = MessageBox.Show(ConstMessages.PLEASE_ENTER_OTHER_DETAILS, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(ConstMessages.PLEASE_ENTER_OTHER_DETAILS, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_SubjMatterOfAgreemnt.Focus()
             Exit Function
         End If
@@ -115,7 +115,7 @@ Public Class frm_Form23_DetailsOfAgreement
         ' Other Purpose is required before saving, even though the section number boxes are not
         ' checked.
         If txt_Agreement_OtherPurpose.Text.Trim.Length = 0 Then
-            Dim result As DialogResult = MessageBox.Show(ConstMessages.PLEASE_ENTER_PARTICULARS_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(ConstMessages.PLEASE_ENTER_PARTICULARS_OF_AGREEMNT, CommonTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_Agreement_OtherPurpose.Focus()
             Exit Function
         End If
