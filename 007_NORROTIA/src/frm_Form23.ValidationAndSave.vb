@@ -101,7 +101,7 @@ Partial Public Class frm_Form23
             ' Index 0 counts as no choice here, so the first list entry cannot be submitted.
             If n60f36778672960a29dea1793.SelectedIndex = 0 Then
                 n332078622e9d44ebffd2e1df.SelectTab(1)
-                Dim result1 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS26"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(j1("Form.Form23.frm_Form23.msgS26"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 n60f36778672960a29dea1793.Focus()
                 Exit Function
             End If
@@ -125,13 +125,13 @@ Partial Public Class frm_Form23
         If CBool(CType(n2f0fd1e89b8de1d57292742e, CheckBox).Checked) = True And _
            CBool(n4a095b18e3bbcbddb68389e0.Checked) = False Then
             n332078622e9d44ebffd2e1df.SelectTab(2)
-            Dim result2 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS3"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS3"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             n4a095b18e3bbcbddb68389e0.Focus()
             Exit Function
         ElseIf CBool(CType(n2f0fd1e89b8de1d57292742e, CheckBox).Checked) = True And _
            CBool(n730cf5cef8fe9097fe1f450c.Checked) = False Then
             n332078622e9d44ebffd2e1df.SelectTab(2)
-            Dim result3 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS4"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS4"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             n730cf5cef8fe9097fe1f450c.Focus()
             Exit Function
         End If
@@ -158,7 +158,7 @@ Partial Public Class frm_Form23
         If CBool(CType(n2f0fd1e89b8de1d57292742e, CheckBox).Checked) = True Then
             If n4d7b3ef7300acf70c892d832.Items.Count = 0 Then
                 n332078622e9d44ebffd2e1df.SelectTab(8)
-                Dim result4 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS14"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(j1("Form.Form23.frm_Form23.msgS14"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ndc0e9c3658a1a3ed1ec94274.Focus()
                 Exit Function
             End If
@@ -185,13 +185,13 @@ Partial Public Class frm_Form23
             If CBool(ne707bb0255363ce4af4d59c8.Checked) = True _
                 And CBool(nf5ced90fd1be73a76a863237.Checked) = True Then
                 n332078622e9d44ebffd2e1df.SelectTab(8)
-                Dim result5 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS15"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(j1("Form.Form23.frm_Form23.msgS15"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ne707bb0255363ce4af4d59c8.Focus()
                 Exit Function
             ElseIf CBool(ne707bb0255363ce4af4d59c8.Checked) = True Then
                 If n8655173af1ec080de2dae0c6.Text.Trim = "" Then
                     n332078622e9d44ebffd2e1df.SelectTab(8)
-                    Dim result6 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS16"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(j1("Form.Form23.frm_Form23.msgS16"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     n8655173af1ec080de2dae0c6.Focus()
                     Exit Function
                 End If
@@ -204,7 +204,7 @@ Partial Public Class frm_Form23
             If CBool(na8d5dd63fba471ebcb1f3e8f.Checked) = True And _
               CBool(n421dd6c30feb9149b349ae67.Checked) = True Then
                 n332078622e9d44ebffd2e1df.SelectTab(8)
-                Dim result7 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS20"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(j1("Form.Form23.frm_Form23.msgS20"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 na8d5dd63fba471ebcb1f3e8f.Focus()
                 Exit Function
             ElseIf n0c5490ca2f6d61c2d410e790.Items.Count = 0 Then
@@ -216,7 +216,7 @@ Partial Public Class frm_Form23
         Else
             If n0c5490ca2f6d61c2d410e790.Items.Count > 0 Then
                 n332078622e9d44ebffd2e1df.SelectTab(8)
-                Dim result8 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS8"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(j1("Form.Form23.frm_Form23.msgS8"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 n0c5490ca2f6d61c2d410e790.Focus()
                 Exit Function
             End If
@@ -227,22 +227,22 @@ Partial Public Class frm_Form23
         ' reported.
         If ne7cf46a078fed4fafd0b5e3a.Text.Trim.Length = 0 Then
             n332078622e9d44ebffd2e1df.SelectTab(9)
-            Dim result9 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS1"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS1"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ne7cf46a078fed4fafd0b5e3a.Focus()
             Exit Function
         ElseIf CBool(n2b4c342f5433ebe591a1da77.Checked) = False Then
             n332078622e9d44ebffd2e1df.SelectTab(9)
-            Dim result10 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS2"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS2"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             n2b4c342f5433ebe591a1da77.Focus()
             Exit Function
         ElseIf nca358758f6d27e6cf4527293.Text.Trim = "" Then
             n332078622e9d44ebffd2e1df.SelectTab(9)
-            Dim result11 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS3"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS3"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             nca358758f6d27e6cf4527293.Focus()
             Exit Function
         ElseIf n57a811f1ed181bb2fd2786c1.Text.Trim = "" Then
             n332078622e9d44ebffd2e1df.SelectTab(9)
-            Dim result12 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS25"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS25"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             n57a811f1ed181bb2fd2786c1.Focus()
             Exit Function
         End If
@@ -260,7 +260,7 @@ Partial Public Class frm_Form23
         ' gives 100 < 105, so the user gets msgS6.
         If atf = True AndAlso atq < atr Then
             n332078622e9d44ebffd2e1df.SelectTab(2)
-            Dim result13 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS6"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS6"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Unchecking the picker makes the user pick the date again. It also means atv would
             ' not write DataInput14 from it.
             n730cf5cef8fe9097fe1f450c.Checked = False
@@ -278,7 +278,7 @@ Partial Public Class frm_Form23
 
         If atg = True AndAlso atq < atr Then
             n332078622e9d44ebffd2e1df.SelectTab(2)
-            Dim result14 As DialogResult = MessageBox.Show(j1("Form.Form23.frm_Form23.msgS7"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(j1("Form.Form23.frm_Form23.msgS7"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
             n4e354948009000152409650b.Checked = False
             n4e354948009000152409650b.Focus()
             Exit Function
