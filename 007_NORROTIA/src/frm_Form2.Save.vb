@@ -92,14 +92,14 @@ Partial Public Class frm_Form2
             Application.DoEvents()
 
             '1048 = "Data Already Save."
-            Dim db As DialogResult = MessageBox.Show(er.getEr(1048), mFormWait.ProgName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(er.getEr(1048), mFormWait.ProgName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' The window is closed before the error box appears, so the message is not hidden
             ' behind it.
             mFormWait.Close()
             Application.DoEvents()
 
-            Dim db As DialogResult = MessageBox.Show(etData.DatabaseError, mFormWait.ProgName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(etData.DatabaseError, mFormWait.ProgName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         bll = Nothing
         ' Runs on both paths, after the Close in whichever branch was taken.

@@ -21,13 +21,13 @@ Partial Public Class frm_Form2
             ' checked before text3 on tab 1, so if both are empty only the text7 message appears.
             If Me.text7.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(0)
-                Dim oresult As DialogResult = MessageBox.Show("العنـــوان التفصيلي مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("العنـــوان التفصيلي مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.text7.Focus()
                 Return True
             End If
             If Me.text3.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(1)
-                Dim oresult As DialogResult = MessageBox.Show("فئة النشاط مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("فئة النشاط مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.text3.Focus()
                 Return True
             End If
@@ -42,7 +42,7 @@ Partial Public Class frm_Form2
             ' is not. The field is then cleared, so if the online box is still ticked on the next
             ' run, the empty check above reports it instead.
             If Me.txt_mas211.Text.Trim = "0" Then
-                Dim oresult As DialogResult = MessageBox.Show("العملة  غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("العملة  غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_mas211.Text = ""
                 Me.txt_mas211.Focus()
                 Return True
@@ -51,13 +51,13 @@ Partial Public Class frm_Form2
             ' must be ticked for online filing.
             If Me.chk_0073.Checked = False Then
                 Me.TabCtrl.SelectTab(5)
-                Dim oresult As DialogResult = MessageBox.Show("فرع شركة اجنبية  مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("فرع شركة اجنبية  مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.chk_0073.Focus()
                 Return True
             End If
             If Me.txt_mas011.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(5)
-                Dim oresult As DialogResult = MessageBox.Show("عنوان الشركة الاجنبية الام  مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("عنوان الشركة الاجنبية الام  مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_mas011.Focus()
                 Return True
             End If
@@ -65,7 +65,7 @@ Partial Public Class frm_Form2
         '------------------------------------------------------------
         If Me.txt_mas011.Text.Trim.Length < 3 And Me.txt_mas011.Text.Trim.Length > 0 Then
             Me.TabCtrl.SelectTab(5)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_mas011.Focus()
             Return True
         End If
@@ -82,7 +82,7 @@ Partial Public Class frm_Form2
         '---------------------------------
         If Me.txt_ValueA1.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueA1.Focus()
             Return True
         End If
@@ -91,33 +91,33 @@ Partial Public Class frm_Form2
             ' Detail field, and the user fixes them one save attempt at a time.
             If Me.txt_DetailA1.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_DetailA1.Focus()
                 Return True
             End If
             If Me.txt_SubValueA1.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueA1.Focus()
                 Return True
             End If
         End If
         If Me.txt_ValueB1.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueB1.Focus()
             Return True
         End If
         If Me.txt_ValueB1.Text.Trim.Length > 0 Or Me.txt_ValueB1.Text <> "0" Then
             If Me.txt_DetailB1.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_DetailB1.Focus()
                 Return True
             End If
             If Me.txt_SubValueB1.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueB1.Focus()
                 Return True
             End If
@@ -127,7 +127,7 @@ Partial Public Class frm_Form2
         ' CodeDetail1 fails, while Code1 "" with an empty CodeDetail1 passes.
         If Me.txt_Code1.Text.Trim = "0" Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة غير صحيحة", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Code1.Text = ""
             Me.txt_Code1.Focus()
             Return True
@@ -135,7 +135,7 @@ Partial Public Class frm_Form2
         If Me.txt_Code1.Text.Trim.Length > 0 Then
             If Me.txt_CodeDetail1.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_CodeDetail1.Focus()
                 Return True
             End If
@@ -151,7 +151,7 @@ Partial Public Class frm_Form2
         ' its Detail and SubValue. Unlike row 1, row 2 has no Code field.
         If Me.txt_ValueA2.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueA2.Focus()
             Return True
         End If
@@ -178,46 +178,46 @@ Partial Public Class frm_Form2
         If Me.txt_ValueB2.Text.Trim.Length > 0 Or Me.txt_ValueB2.Text <> "0" Then
             If Me.txt_DetailB2.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_DetailB2.Focus()
                 Return True
             End If
             If Me.txt_SubValueB2.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueB2.Focus()
                 Return True
             End If
         End If
         If Me.txt_Required2.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required2.Focus()
             Return True
         End If
         If Me.txt_ValueA3.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueA3.Focus()
             Return True
         End If
         If Me.txt_ValueA3.Text.Trim.Length > 0 Or Me.txt_ValueA3.Text <> "0" Then
             If Me.txt_DetailA3.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_DetailA3.Focus()
                 Return True
             End If
             If Me.txt_SubValueA3.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueA3.Focus()
                 Return True
             End If
         End If
         If Me.txt_ValueB3.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueB3.Focus()
             Return True
         End If
@@ -230,27 +230,27 @@ Partial Public Class frm_Form2
             End If
             If Me.txt_SubValueB3.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueB3.Focus()
                 Return True
             End If
         End If
         If Me.txt_Required3.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required3.Focus()
             Return True
         End If
         If Me.txt_ValueA4.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueA4.Focus()
             Return True
         End If
         If Me.txt_ValueA4.Text.Trim.Length > 0 Or Me.txt_ValueA4.Text <> "0" Then
             If Me.txt_DetailA4.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_DetailA4.Focus()
                 Return True
             End If
@@ -263,7 +263,7 @@ Partial Public Class frm_Form2
         End If
         If Me.txt_ValueB4.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueB4.Focus()
             Return True
         End If
@@ -276,7 +276,7 @@ Partial Public Class frm_Form2
             End If
             If Me.txt_SubValueB4.Text.Trim.Length = 0 Then
                 Me.TabCtrl.SelectTab(3)
-                Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.txt_SubValueB4.Focus()
                 Return True
             End If
@@ -286,7 +286,7 @@ Partial Public Class frm_Form2
         ' it is filled.
         If Me.txt_TotalValue.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_TotalValue.Focus()
             Return True
         ElseIf Me.txt_Required4.Text.Trim.Length = 0 Then
@@ -296,17 +296,17 @@ Partial Public Class frm_Form2
             Return True
         ElseIf Me.txt_Required5.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required5.Focus()
             Return True
         ElseIf Me.txt_Required6.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required6.Focus()
             Return True
         ElseIf Me.txt_Required7.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required7.Focus()
             Return True
         ElseIf Me.txt_Required8.Text.Trim.Length = 0 Then
@@ -316,12 +316,12 @@ Partial Public Class frm_Form2
             Return True
         ElseIf Me.txt_Required9.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required9.Focus()
             Return True
         ElseIf Me.txt_Required10.Text.Trim.Length = 0 Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("البيان مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_Required10.Focus()
             Return True
         End If
@@ -330,7 +330,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.text3.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(1)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_mas211.Text = ""
             Me.txt_mas211.Focus()
             Return True
@@ -344,7 +344,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_ValueA1.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' The smaller-side field is cleared, not the total. On the next call the empty check
             ' for txt_ValueA2 earlier in this function fails first, so the comparisons are only
             ' reached again once a new value is typed.
@@ -356,7 +356,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_SubValueA1.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_SubValueA2.Text = ""
             Me.txt_SubValueA2.Focus()
             Return True
@@ -365,7 +365,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_ValueB1.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueB2.Text = ""
             Me.txt_ValueB2.Focus()
             Return True
@@ -395,7 +395,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_SubValueA2.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_SubValueA3.Text = ""
             Me.txt_SubValueA3.Focus()
             Return True
@@ -424,7 +424,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_ValueA3.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueA4.Text = ""
             Me.txt_ValueA4.Focus()
             Return True
@@ -433,7 +433,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_SubValueA3.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_SubValueA4.Text = ""
             Me.txt_SubValueA4.Focus()
             Return True
@@ -442,7 +442,7 @@ Partial Public Class frm_Form2
         m_Total = CDbl(Cmn.NZ(Me.txt_ValueB3.Text.Trim, "0"))
         If m_Value > m_Total Then
             Me.TabCtrl.SelectTab(3)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اكبر من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_ValueB4.Text = ""
             Me.txt_ValueB4.Focus()
             Return True
@@ -481,7 +481,7 @@ Partial Public Class frm_Form2
         ' cleared, while a declared 35 or 40 passes.
         If Not (m_Value >= m_Total) Then
             Me.TabCtrl.SelectTab(4)
-            Dim oresult As DialogResult = MessageBox.Show("القيمة اقل من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("القيمة اقل من الاجمالي ", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.txt_TotalValue.Text = ""
             Me.txt_TotalValue.Focus()
             Return True
@@ -489,13 +489,13 @@ Partial Public Class frm_Form2
         '---------------------------------
         If Me.rdo_Type1.Checked = False And Me.rdo_Type2.Checked = False Then
             Me.TabCtrl.SelectTab(8)
-            Dim oresult As DialogResult = MessageBox.Show("حدد مجال الإلغاء  ( نوع الشركة )", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("حدد مجال الإلغاء  ( نوع الشركة )", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.rdo_Type1.Focus()
             Return True
 
         ElseIf Me.txt_DecisionNo.Text.Trim.Length() = 0 Then
             Me.TabCtrl.SelectTab(8)
-            Dim oresult As DialogResult = MessageBox.Show("  رقم القرار مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("  رقم القرار مطلوب", glb.MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_DecisionNo.Focus()
             Return True
         ElseIf Me.chk_Confirm.Checked = False Then
@@ -517,7 +517,7 @@ Partial Public Class frm_Form2
             Me.TabCtrl.SelectTab(8)
             Dim s As String
             s = "  يجب تحديد  جهة اصدار الاقرار"
-            Dim iresult As DialogResult = MessageBox.Show(s, glb.MSG, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+            MessageBox.Show(s, glb.MSG, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
             Me.cbo_IssuingAuthority.Focus()
             Return True
         ElseIf Me.cbo_TechnicalOffice.Text.Trim() = "" Then
