@@ -98,9 +98,9 @@ Public Class frm_Form1A_NewOrUpdate
                             m_exception = BrasatiaException.BrasatiaException.getNewObject()
                             If m_classForm1AData.DeleteRec(id_del, m_frmType, m_exception) Then
                                 Load_Data_to_Listbox()
-                                Dim Orgres As DialogResult = MessageBox.Show("تم حذف المحضر", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show("تم حذف المحضر", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
-                                Dim Orgres As DialogResult = MessageBox.Show("لم يتم حذف المحضر", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show("لم يتم حذف المحضر", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                             End If
 
@@ -161,7 +161,7 @@ Public Class frm_Form1A_NewOrUpdate
             frmWait.Dispose()
             Application.DoEvents()
         Else
-            Dim Orgres As DialogResult = MessageBox.Show("يجب اختيار المحضر ", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("يجب اختيار المحضر ", message_titel, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             frmWait.Dispose()
             Application.DoEvents()
             Me.Show()
