@@ -20,7 +20,7 @@ Partial Public Class frm_Form1A
             ' passes and no warning is shown.
             tbc_Main.SelectTab(0)
             If txt_AdviserNum.Text.Trim.Length > 4 Then
-                Dim LMsg1 As DialogResult = MessageBox.Show("You are not allowed to enter a specific adviser in Adviser Number in Form 1A." & vbCr & vbCr & "Only the generic adviser 9000 should be used.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("You are not allowed to enter a specific adviser in Adviser Number in Form 1A." & vbCr & vbCr & "Only the generic adviser 9000 should be used.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' Putting the cursor back in the field and leaving at once means the later rules
                 ' are not checked until the user leaves the field again.
                 txt_AdviserNum.Focus()
@@ -38,7 +38,7 @@ Partial Public Class frm_Form1A
             If (cbo_LC.Text.ToLower = "M" Or cbo_LC.Text.ToLower = "Y") And (cbo_LCType.Text.ToLower = "AR" Or cbo_LCType.Text.ToLower = "Auth") Then
                 If txt_AdviserNum.Text.Trim.Length > 4 Then
                     If txt_AdviserNum.Text.ToLower.Contains("") Then
-                        Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txt_AdviserNum.Focus()
                         Exit Sub
                     End If
@@ -53,7 +53,7 @@ Partial Public Class frm_Form1A
             If (cbo_LC.Text.ToLower = "M" Or cbo_LC.Text.ToLower = "Y") And (cbo_LCType.Text.ToLower = "AR" Or cbo_LCType.Text.ToLower = "Auth") Then
                 If txt_AdviserNum.Text.Trim.Length > 4 Then
                     If txt_AdviserNum.Text.ToLower.Contains("") Then
-                        Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txt_AdviserNum.Focus()
                         Exit Sub
                     End If
@@ -71,7 +71,7 @@ Partial Public Class frm_Form1A
                     If Not txt_AdviserNum.Text.ToLower.Contains("Adviser Number") Then
                         ' This is the only warning here that asks for leading zeros, so a longer
                         ' variation number is treated as possibly badly padded.
-                        Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please ensure leading zeros and enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please ensure leading zeros and enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txt_AdviserNum.Focus()
                         Exit Sub
                     End If
@@ -86,7 +86,7 @@ Partial Public Class frm_Form1A
                 tbc_Main.SelectTab(1)
                 If txt_AdviserNum.Text.Trim.Length > 4 Then
                     If txt_AdviserNum.Text.ToLower.Contains("") Then
-                        Dim LMsg1 As DialogResult = MessageBox.Show("If Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("If Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         txt_AdviserNum.Focus()
                         Exit Sub
                     End If
@@ -114,7 +114,7 @@ Partial Public Class frm_Form1A
             tbc_Main.SelectTab(1)
             If txt_AdviserNum.Text.Trim.Length > 4 Then
                 If txt_AdviserNum.Text.ToLower.Contains("") Then
-                    Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     txt_AdviserNum.Focus()
                     Exit Sub
                 End If
@@ -126,7 +126,7 @@ Partial Public Class frm_Form1A
             tbc_Main.SelectTab(1)
             If txt_AdviserNum.Text.Trim.Length > 4 Then
                 If txt_AdviserNum.Text.ToLower.Contains("") Then
-                    Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     txt_AdviserNum.Focus()
                     Exit Sub
                 End If
@@ -139,7 +139,7 @@ Partial Public Class frm_Form1A
             tbc_Main.SelectTab(1)
             If txt_AdviserNum.Text.Trim.Length > 4 Then
                 If Not txt_AdviserNum.Text.ToLower.Contains("Adviser Number") Then
-                    Dim LMsg1 As DialogResult = MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please ensure leading zeros and enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show("If change of Licensee Code (LC) is Y, Type of integration should be a specific adviser number." & vbCr & vbCr & "Please ensure leading zeros and enter a specific adviser in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     txt_AdviserNum.Focus()
                     Exit Sub
                 End If
@@ -166,7 +166,7 @@ Partial Public Class frm_Form1A
             tbc_Main.SelectTab(1)
             If txt_AdviserNum.Text.Trim.Length <= 4 Then
                 If txt_AdviserNum.Text.ToLower.Contains("000") Then
-                    Dim LMsg1 As DialogResult = MessageBox.Show("Adviser Number in Form 1A is too short for this type of integration." & vbCr & vbCr & "Please ensure leading zeros in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show("Adviser Number in Form 1A is too short for this type of integration." & vbCr & vbCr & "Please ensure leading zeros in Adviser Number in Form 1A.", ApplicationTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     txt_AdviserNum.Focus()
                     Exit Sub
                 End If

@@ -34,7 +34,7 @@ Partial Public Class frm_Form1A
         If CType(TX_acres, TextBox).Text.ToLower.Contains("men") Or CType(TX_acres, TextBox).Text.ToLower.Contains("foment") Then
             TabControl1.SelectTab(0)
             If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
-                Dim dt As DialogResult = MessageBox.Show("Campo Diferencia de cabida a inscribir no es numerico. Porfavor Compruebe si en el Promovido, Afectada o Finca Aportada", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Campo Diferencia de cabida a inscribir no es numerico. Porfavor Compruebe si en el Promovido, Afectada o Finca Aportada", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Calling Focus inside the Leave handler puts the user back in the field they just
                 ' left, and Exit Sub keeps any later rule from showing a second message.
                 CType(TX_acres, Control).Focus()
@@ -50,7 +50,7 @@ Partial Public Class frm_Form1A
             If (CType(CB_municipal, ComboBox).Text.ToLower = "ciudad real" Or CType(CB_municipal, ComboBox).Text.ToLower = "membrilla") And (CType(CB_concentrar, ComboBox).Text.ToLower = "san juan de la vega" Or CType(CB_concentrar, ComboBox).Text.ToLower = "terreros") Then
                 If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                     If CType(TX_acres, TextBox).Text.ToLower.Contains("no") Then
-                        Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         CType(TX_acres, Control).Focus()
                         Exit Sub
                     End If
@@ -64,7 +64,7 @@ Partial Public Class frm_Form1A
             If (CType(CB_municipal, ComboBox).Text.ToLower = "ciudad real" Or CType(CB_municipal, ComboBox).Text.ToLower = "membrilla") And (CType(CB_concentrar, ComboBox).Text.ToLower = "san juan de la vega" Or CType(CB_concentrar, ComboBox).Text.ToLower = "terreros") Then
                 If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                     If CType(TX_acres, TextBox).Text.ToLower.Contains("no") Then
-                        Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         CType(TX_acres, Control).Focus()
                         Exit Sub
                     End If
@@ -80,7 +80,7 @@ Partial Public Class frm_Form1A
                 TabControl1.SelectTab(5)
                 If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                     If Not CType(TX_acres, TextBox).Text.ToLower.Contains("si") Then
-                        Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         CType(TX_acres, Control).Focus()
                         Exit Sub
                     End If
@@ -94,7 +94,7 @@ Partial Public Class frm_Form1A
                 TabControl1.SelectTab(2)
                 If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                     If CType(TX_acres, TextBox).Text.ToLower.Contains("no") Then
-                        Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         CType(TX_acres, Control).Focus()
                         Exit Sub
                     End If
@@ -120,7 +120,7 @@ Partial Public Class frm_Form1A
             TabControl1.SelectTab(2)
             If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                 If CType(TX_acres, TextBox).Text.ToLower.Contains("no") Then
-                    Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Existe Diferencia de Cabida a inscribir FINCA APORTADA. Compruebe si la opcion de ajuste a cabida es SI.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
                     Exit Sub
                 End If
@@ -142,7 +142,7 @@ Partial Public Class frm_Form1A
             TabControl1.SelectTab(2)
             If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                 If Not CType(TX_acres, TextBox).Text.ToLower.Contains("si") Then
-                    Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
                     Exit Sub
                 End If
@@ -154,7 +154,7 @@ Partial Public Class frm_Form1A
             TabControl1.SelectTab(2)
             If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                 If CType(TX_acres, TextBox).Text.ToLower.Contains("men") Then
-                    Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a Inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL o MEMBRILLA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Existe Diferencia de Cabida a Inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL o MEMBRILLA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
                     Exit Sub
                 End If
@@ -164,7 +164,7 @@ Partial Public Class frm_Form1A
             TabControl1.SelectTab(2)
             If CType(TX_acres, TextBox).Text.Trim.Length <= 0 Then
                 If CType(TX_acres, TextBox).Text.ToLower.Contains("men") Then
-                    Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a Inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL o MEMBRILLA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Existe Diferencia de Cabida a Inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE CIUDAD REAL o MEMBRILLA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
                     Exit Sub
                 End If
@@ -175,7 +175,7 @@ Partial Public Class frm_Form1A
             TabControl1.SelectTab(4)
             If CType(TX_acres, TextBox).Text.Trim.Length > 0 Then
                 If Not CType(TX_acres, TextBox).Text.ToLower.Contains("si") Then
-                    Dim dt As DialogResult = MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE SAN JUAN DE LA VEGA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Existe Diferencia de Cabida a inscribir PROMOVIDO. Compruebe si la opcion es AYUNTAMIENTO DE SAN JUAN DE LA VEGA.", Globals.msj_aplicación, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     CType(TX_acres, Control).Focus()
                     Exit Sub
                 End If

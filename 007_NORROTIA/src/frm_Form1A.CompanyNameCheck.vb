@@ -39,7 +39,7 @@ Partial Public Class frm_Form1A
             ' counts as 50 and passes; only 51 or more trimmed characters warn. For example,
             ' "Acme-Holdings" (13 characters) opens tab 4 and then continues to the later rules.
             If tb_CompanyName.Text.Trim.Length > 50 Then
-                Dim result As DialogResult = MessageBox.Show("Company Name field, using the hyphen symbol '-' at position 51, is invalid.",
+                MessageBox.Show("Company Name field, using the hyphen symbol '-' at position 51, is invalid.",
                                                               msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' Calling Focus inside the Leave handler pulls the caret back into the name box,
                 ' so the user stays there until the name is edited or the role and job selections
@@ -67,7 +67,7 @@ Partial Public Class frm_Form1A
                     ' The hyphen test looks at the whole name, not only at the 51st character, so
                     ' a hyphen at position 3 of a 60-character name also warns.
                     If tb_CompanyName.Text.ToLower.Contains(Chr(45)) Then
-                        Dim result As DialogResult = MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
+                        MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
                                                                      msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         tb_CompanyName.Focus()
                         Exit Sub
@@ -87,7 +87,7 @@ Partial Public Class frm_Form1A
                  cbo_JobDescAOF.Text.ToLower = "effective controller") Then
                 If tb_CompanyName.Text.Trim.Length > 50 Then
                     If tb_CompanyName.Text.ToLower.Contains(Chr(45)) Then
-                        Dim result As DialogResult = MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
+                        MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
                                                                      msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         tb_CompanyName.Focus()
                         Exit Sub
@@ -145,7 +145,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length > 50 Then
                 If tb_CompanyName.Text.ToLower.Contains("") Then
-                    Dim result As DialogResult = MessageBox.Show("",
+                    MessageBox.Show("",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -164,7 +164,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length > 50 Then
                 If tb_CompanyName.Text.ToLower.Contains(Chr(45)) Then
-                    Dim result As DialogResult = MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
+                    MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -181,7 +181,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length > 50 Then
                 If tb_CompanyName.Text.ToLower.Contains(Chr(45)) Then
-                    Dim result As DialogResult = MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
+                    MessageBox.Show("Executive Director and either Chief Operating Officer (COO) or Effective Controller (EC) does not include the hyphen symbol (-) character, should not be at position 51 of the field.",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -200,7 +200,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length > 50 Then
                 If Not tb_CompanyName.Text.ToLower.Contains(Chr(46)) Then
-                    Dim result As DialogResult = MessageBox.Show("Nominee Company Limited with Executive Director does not include the period symbol (.) at position 51 of the field and Nominee Guarantor.",
+                    MessageBox.Show("Nominee Company Limited with Executive Director does not include the period symbol (.) at position 51 of the field and Nominee Guarantor.",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -219,7 +219,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length > 50 Then
                 If tb_CompanyName.Text.ToLower.Contains("") Then
-                    Dim result As DialogResult = MessageBox.Show("",
+                    MessageBox.Show("",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -237,7 +237,7 @@ Partial Public Class frm_Form1A
             ' reverse of every earlier length test.
             If tb_CompanyName.Text.Trim.Length <= 50 Then
                 If tb_CompanyName.Text.ToLower.Contains("") Then
-                    Dim result As DialogResult = MessageBox.Show("",
+                    MessageBox.Show("",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub
@@ -253,7 +253,7 @@ Partial Public Class frm_Form1A
             tcForm1A.SelectTab(4)
             If tb_CompanyName.Text.Trim.Length <= 50 Then
                 If Not tb_CompanyName.Text.ToLower.Contains("") Then
-                    Dim result As DialogResult = MessageBox.Show("",
+                    MessageBox.Show("",
                                                                  msgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     tb_CompanyName.Focus()
                     Exit Sub

@@ -359,12 +359,12 @@ Partial Public Class frm_Form1A
             Dim index As Integer = chklist.CheckedItems.Count
             If radindividual.Checked = True Then
                 If index > 4 Then
-                    Dim result As DialogResult = MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                    MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     e.NewValue = CheckState.Unchecked
                 End If
             ElseIf radexistingcompany.Checked = True Then
                 If index > 4 Then
-                    Dim result As DialogResult = MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                    MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     e.NewValue = CheckState.Unchecked
                 End If
             ElseIf radothercompany.Checked = True Then
@@ -375,7 +375,7 @@ Partial Public Class frm_Form1A
             ElseIf radnewcompany.Checked = True Then
                 If radindividual.Checked = True Then
                     If index > 4 Then
-                        Dim result As DialogResult = MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                        MessageBox.Show("Maximum 5 service provider can be selected.", classGlobal.gstrApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                         e.NewValue = CheckState.Unchecked
                     End If
                 End If
@@ -492,7 +492,7 @@ Partial Public Class frm_Form1A
                         Dim objProcess As Process = Process.Start(SaveFileDialog1.FileName)
 
                     Catch ex As Exception
-                        Dim result As DialogResult = MessageBox.Show(ex.Message)
+                        MessageBox.Show(ex.Message)
                     End Try
                 End If
             Else

@@ -44,7 +44,7 @@ Partial Public Class frm_Form1A
                     If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("none") Then
                         ' Here any text that contains "none" is rejected, even as part of a longer
                         ' word, because Contains matches substrings.
-                        Dim dlg As DialogResult = MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                         ' Focus is returned before leaving, so the user stays in the field to
                         ' correct it.
@@ -64,7 +64,7 @@ Partial Public Class frm_Form1A
             If ((ComboBox44.Text.ToLower() = "citizenship or residency in a particular country" Or (ComboBox44.Text.ToLower() = "investment equitycharacteristics")) And (ComboBox45.Text.ToLower() = "jhb pics (sorting" Or ComboBox45.Text.ToLower() = "dana quill")) Then
                 If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length > 2 Then
                     If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("none") Then
-                        Dim dlg As DialogResult = MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                         New_Application_In_Plain_EnglishTextBox.Focus()
                         Exit Sub
@@ -84,7 +84,7 @@ Partial Public Class frm_Form1A
                     ' characters is rejected unless it contains the listed phrase in any letter
                     ' case.
                     If Not New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("any members of the ut") Then
-                        Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         New_Application_In_Plain_EnglishTextBox.Focus()
                         Exit Sub
                     End If
@@ -118,7 +118,7 @@ Partial Public Class frm_Form1A
             Me.Form1ATabControl.SelectTab(47)
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length > 2 Then
                 If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("") Then
-                    Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
                 End If
@@ -146,7 +146,7 @@ Partial Public Class frm_Form1A
             Me.Form1ATabControl.SelectTab(51)
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length > 2 Then
                 If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("none") Then
-                    Dim dlg As DialogResult = MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("The information originally disclosed on Businessman insider in relation to the discret	 and yznj have nothing to do with Personal Letters.Please do not write supplementary information for it.", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
@@ -160,7 +160,7 @@ Partial Public Class frm_Form1A
             Me.Form1ATabControl.SelectTab(51)
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length > 2 Then
                 If Not New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("any members of the ut") Then
-                    Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
                 End If
@@ -173,7 +173,7 @@ Partial Public Class frm_Form1A
             Me.Form1ATabControl.SelectTab(51)
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length > 2 Then
                 If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("") Then
-                    Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
                 End If
@@ -188,7 +188,7 @@ Partial Public Class frm_Form1A
             ' to the next test.
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length <= Globals.gc_int_number_of_characters_in_field_in_Plain_English Then
                 If New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("") Then
-                    Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
                 End If
@@ -200,7 +200,7 @@ Partial Public Class frm_Form1A
             ' Uses the same Globals upper length limit as the block above.
             If New_Application_In_Plain_EnglishTextBox.Text.Trim.Length <= Globals.gc_int_number_of_characters_in_field_in_Plain_English Then
                 If Not New_Application_In_Plain_EnglishTextBox.Text.ToLower.Contains("") Then
-                    Dim dlg As DialogResult = MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("", Globals.gc_str_software_Caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     New_Application_In_Plain_EnglishTextBox.Focus()
                     Exit Sub
                 End If

@@ -69,7 +69,7 @@ Partial Public Class frm_Form1A
                     ' guarded by the trimmed length.
                     If txtAddTP.Text.Trim.Length > 0 Then
                         If txtAddTP.Text.ToLower.Contains("nill") Then
-                            Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan cannot be ""Nill"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Type of Plan cannot be ""Nill"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Dim xxr As Boolean = txtAddTP.Focus
                             Exit Sub
                         End If
@@ -91,7 +91,7 @@ Partial Public Class frm_Form1A
                     Me.tabTabProfiles.SelectTab(cTAB4)
                     If txtAddTP.Text.Trim.Length > 0 Then
                         If txtAddTP.Text.ToLower.Contains("nill") Then
-                            Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan cannot be ""Nill"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Type of Plan cannot be ""Nill"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Dim xxr As Boolean = txtAddTP.Focus
                             Exit Sub
                         End If
@@ -113,7 +113,7 @@ Partial Public Class frm_Form1A
                     Me.tabTabProfiles.SelectTab(cTAB4)
                     If txtAddTP.Text.Trim.Length > 0 Then
                         If txtAddTP.Text.ToLower.Contains("net of") Then
-                            Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan cannot be ""Net of"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Type of Plan cannot be ""Net of"".Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Dim xxr As Boolean = txtAddTP.Focus
                             Exit Sub
                         End If
@@ -136,7 +136,7 @@ Partial Public Class frm_Form1A
                     Me.tabTabProfiles.SelectTab(cTAB4)
                     If txtAddTP.Text.Trim.Length > 0 Then
                         If txtAddTP.Text.ToLower.Contains(cPR120) Then
-                            Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan cannot be ""One step.Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Type of Plan cannot be ""One step.Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Dim xxr As Boolean = txtAddTP.Focus
                             Exit Sub
                         End If
@@ -156,7 +156,7 @@ Partial Public Class frm_Form1A
                     Me.tabTabProfiles.SelectTab(cTAB4)
                     If txtAddTP.Text.Trim.Length > 0 Then
                         If txtAddTP.Text.ToLower.Contains(cPR120) Then
-                            Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan cannot be ""One step.Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Type of Plan cannot be ""One step.Please enter other type of plan.", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Dim xxr As Boolean = txtAddTP.Focus
                             Exit Sub
                         End If
@@ -193,7 +193,7 @@ Partial Public Class frm_Form1A
             Me.tabTabProfiles.SelectTab(cTAB4)
             If txtAddTP.Text.Trim.Length > 0 Then
                 If Not txtAddTP.Text.ToLower.Contains("net of") Then
-                    Dim xyz As DialogResult = MessageBox.Show("Type of Plan when LT, either state net of taxes or entity level name", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Type of Plan when LT, either state net of taxes or entity level name", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Dim pwd As Boolean = txtAddTP.Focus
                     Exit Sub
                 End If
@@ -238,7 +238,7 @@ Partial Public Class frm_Form1A
                 Me.tabTabProfiles.SelectTab(cTAB4)
                 If txtAddTP.Text.Trim.Length > 0 Then
                     If txtAddTP.Text.ToLower.Contains(cPR4510) Then
-                        Dim xrs As DialogResult = MessageBox.Show("Type of Plan should only specified as Flat Securities, Available-for- Sale Securities, Held-to- Maturity Securities", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Type of Plan should only specified as Flat Securities, Available-for- Sale Securities, Held-to- Maturity Securities", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         txtAddTP.Focus()
                         Exit Sub
                     End If
@@ -253,7 +253,7 @@ Partial Public Class frm_Form1A
             Me.tabTabProfiles.SelectTab(cTAB4)
             If txtAddTP.Text.Trim.Length > 0 Then
                 If txtAddTP.Text.ToLower.Contains(cPR4510) Then
-                    Dim xrs2 As DialogResult = MessageBox.Show("Type of Plan should only specified as Flat Securities, Available-for- Sale Securities, Held-to- Maturity Securities", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Type of Plan should only specified as Flat Securities, Available-for- Sale Securities, Held-to- Maturity Securities", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtAddTP.Focus()
                     Exit Sub
                 End If
@@ -267,7 +267,7 @@ Partial Public Class frm_Form1A
 
             If txtAddTP.Text.Trim.Length > 0 Then
                 If txtAddTP.Text.ToLower.Contains("net of") Then
-                    Dim xrs As DialogResult = MessageBox.Show("Type of Plan can only be specified as,'Flat-Amount-Available for Sale', 'Available / Sale /Statement of Investments'", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Type of Plan can only be specified as,'Flat-Amount-Available for Sale', 'Available / Sale /Statement of Investments'", vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     Dim pwd As Boolean = txtAddTP.Focus
                     Exit Sub

@@ -495,7 +495,7 @@ Partial Public Class frm_Form1A
         If CType(rb_State_Proposed, RadioButton).Checked Then
             If CType(lstv_Statn_Promotr_registred, ListView).Items.Count = A.j.re(29948) Then
                 CType(tabctrl_Appointment, TabControl).SelectTab(A.j.re(29952))
-                Dim x As DialogResult = MessageBox.Show(A.k.sj(244247), WC_Confirmation, CType(A.j.re(29956), MessageBoxButtons), CType(A.j.re(29960), MessageBoxIcon))
+                MessageBox.Show(A.k.sj(244247), WC_Confirmation, CType(A.j.re(29956), MessageBoxButtons), CType(A.j.re(29960), MessageBoxIcon))
                 Dim f As Boolean = CType(lstv_Statn_Promotr_registred, ListView).Focus()
                 fn_check_No_Director_Add_State = A.j.re(29964) <> 0
                 Exit Function
@@ -541,11 +541,11 @@ Partial Public Class frm_Form1A
             fn_Update_Saved_ID(ri_Inserted_ID)
             w23_wait.Close()
             Windows.Forms.Application.DoEvents()
-            Dim dlgResult As DialogResult = MessageBox.Show(A.k.sj(244417), WC_Confirmation, CType(A.j.re(29972), MessageBoxButtons), CType(A.j.re(29976), MessageBoxIcon))
+            MessageBox.Show(A.k.sj(244417), WC_Confirmation, CType(A.j.re(29972), MessageBoxButtons), CType(A.j.re(29976), MessageBoxIcon))
         Else
             w23_wait.Close()
             Windows.Forms.Application.DoEvents()
-            Dim dlgError As DialogResult = MessageBox.Show(aobjInsertException.DatabaseError, WC_Confirmation, CType(A.j.re(29980), MessageBoxButtons), CType(A.j.re(29984), MessageBoxIcon))
+            MessageBox.Show(aobjInsertException.DatabaseError, WC_Confirmation, CType(A.j.re(29980), MessageBoxButtons), CType(A.j.re(29984), MessageBoxIcon))
         End If
 
         aobjDataLayer = Nothing 'release object

@@ -29,7 +29,7 @@ Partial Public Class frm_Form1A
         If (Me.tx_Response.Text.ToLower.Contains(Discapacidad) Or Me.tx_Response.Text.ToLower.Contains("discapacitado")) Then
             Me.TabControl1.SelectTab(calculo)
             If Me.tx_Response.Text.Trim.Length > 0 Then
-                Dim result As DialogResult = MessageBox.Show(Quisdatos, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                MessageBox.Show(Quisdatos, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 ' Exiting here stops the later blocks from moving the view away from the calculo
                 ' tab and from showing a second warning.
                 Me.tx_Response.Focus()
@@ -62,7 +62,7 @@ Partial Public Class frm_Form1A
                 (Me.cb_objsocial.Text.ToLower = cambiarioalper Or Me.cb_objsocial.Text.ToLower = actcambiarioalper) Then
                 If Me.tx_Response.Text.Trim.Length > 0 Then
                     If Me.tx_Response.Text.ToLower.Contains("informar") Then
-                        Dim result As DialogResult = MessageBox.Show(conf_inf_nomb, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                        MessageBox.Show(conf_inf_nomb, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         Me.tx_Response.Focus()
                         Exit Sub
                     End If
@@ -81,7 +81,7 @@ Partial Public Class frm_Form1A
                 Me.TabControl1.SelectTab(respuesta)
                 If Me.tx_Response.Text.Trim.Length > 0 Then
                     If Not Me.tx_Response.Text.ToLower.Contains("dólar") Then
-                        Dim result As DialogResult = MessageBox.Show(conf_inf_nomb_pl, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                        MessageBox.Show(conf_inf_nomb_pl, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         Me.tx_Response.Focus()
                         Exit Sub
                     End If
@@ -111,7 +111,7 @@ Partial Public Class frm_Form1A
             Me.TabControl1.SelectTab(respuesta)
             If Me.tx_Response.Text.Trim.Length > 0 Then
                 If Me.tx_Response.Text.ToLower.Contains("vacío") Then
-                    Dim result As DialogResult = MessageBox.Show(conf_inf_nomb_ec, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    MessageBox.Show(conf_inf_nomb_ec, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Me.tx_Response.Focus()
                     Exit Sub
                 End If
@@ -125,7 +125,7 @@ Partial Public Class frm_Form1A
             Me.TabControl1.SelectTab(respuesta)
             If Me.tx_Response.Text.Trim.Length > 0 Then
                 If Me.tx_Response.Text.ToLower.Contains("informar") Then
-                    Dim result As DialogResult = MessageBox.Show(conf_inf_nomb, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    MessageBox.Show(conf_inf_nomb, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Me.tx_Response.Focus()
                     Exit Sub
                 End If
@@ -165,7 +165,7 @@ Partial Public Class frm_Form1A
             Me.TabControl1.SelectTab(respuesta)
             If Me.tx_Response.Text.Trim.Length > 0 Then
                 If Me.tx_Response.Text.ToLower.Contains("soporte") Then
-                    Dim result As DialogResult = MessageBox.Show(conf_inf_nomb_pr_2, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    MessageBox.Show(conf_inf_nomb_pr_2, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Me.tx_Response.Focus()
                     Exit Sub
                 End If
@@ -177,7 +177,7 @@ Partial Public Class frm_Form1A
             Me.TabControl1.SelectTab(respuesta)
             If Me.tx_Response.Text.Trim.Length <= 0 Then
                 If Me.tx_Response.Text.ToLower.Contains("soporte") Then
-                    Dim result As DialogResult = MessageBox.Show(conf_inf_dev, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    MessageBox.Show(conf_inf_dev, anivcliente2, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Me.tx_Response.Focus()
                     Exit Sub
                 End If
