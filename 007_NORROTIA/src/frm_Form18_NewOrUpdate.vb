@@ -80,11 +80,11 @@ Public Class frm_Form18_NewOrUpdate
                             Me.lvw_Form18_2_Data.SelectedItems(0).Remove()
                             frmWaiting.Close()
                             System.Windows.Forms.Application.DoEvents()
-                            Dim dd As DialogResult = MessageBox.Show("删除文档成功", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("删除文档成功", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             ' On failure the wait form stays open behind this message until the
                             ' Dispose below.
-                            Dim dd As DialogResult = MessageBox.Show("删除文档失败", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("删除文档失败", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                         frmWaiting.Dispose()
                         System.Windows.Forms.Application.DoEvents()
@@ -134,7 +134,7 @@ Public Class frm_Form18_NewOrUpdate
             frmWaiting.Dispose()
             System.Windows.Forms.Application.DoEvents()
         Else
-            Dim dd As DialogResult = MessageBox.Show("请先选择一个文档再编辑", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("请先选择一个文档再编辑", mdlPublicVariables.gc_strAppName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             frmWaiting.Dispose()
             System.Windows.Forms.Application.DoEvents()
             ' With no selection the hidden list is shown again so the user can pick a row.
