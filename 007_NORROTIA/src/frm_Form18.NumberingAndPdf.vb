@@ -148,7 +148,7 @@ Partial Public Class frm_Form18
                             Dim proc As Process = Process.Start(dlg.FileName)
                             System.IO.File.Delete(DestinationFolder)
                         Catch ex As Exception
-                            Dim dr As DialogResult = MessageBox.Show(ex.Message)
+                            MessageBox.Show(ex.Message)
                         End Try
                     End If
                 Else
@@ -167,7 +167,7 @@ Partial Public Class frm_Form18
             End If
             waitForm = Nothing
         Else
-            Dim ret As DialogResult = MessageBox.Show("Current submission type settings does not support this version of form,Please change current setting under registration info for this form", w23aceparamcls.s_VersionMsg, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Current submission type settings does not support this version of form,Please change current setting under registration info for this form", w23aceparamcls.s_VersionMsg, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
     ''' <summary>
@@ -211,7 +211,7 @@ Partial Public Class frm_Form18
             System.Windows.Forms.Application.DoEvents()
             If w23acBook.uf_selectbookhighlight("Template Source Folder", "IND22", "IND22") Then
                 wait.Close()
-                Dim diaret As DialogResult = MessageBox.Show("This form has been changed from last year. Please read more information before preparing form.")
+                MessageBox.Show("This form has been changed from last year. Please read more information before preparing form.")
             End If
             System.Windows.Forms.Application.DoEvents()
             ' Dispose runs whether or not the wait form was already closed above.

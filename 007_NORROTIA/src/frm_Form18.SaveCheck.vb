@@ -31,7 +31,7 @@ Partial Public Class frm_Form18
         ' neither button alone is at fault, so focus goes to pnlEntry instead of either button.
         If CType(rbt4301, RadioButton).Checked = CBool(A.j.re(252196)) And CType(rbt5301, RadioButton).Checked = CBool(A.j.re(252200)) Then
             Me.tlcal00101.SelectTab(A.j.re(252204))
-            Dim myMessage3 As DialogResult = MessageBox.Show(A.k.sj(462389), VVC, A.j.re(252208), A.j.re(252212))
+            MessageBox.Show(A.k.sj(462389), VVC, A.j.re(252208), A.j.re(252212))
             Dim z29 As Boolean = pnlEntry.Focus()
             Return isValid
         End If
@@ -40,7 +40,7 @@ Partial Public Class frm_Form18
         If CType(rbt4301, RadioButton).Checked Then
             If CType(txt4301111, TextBox).Text.Trim.Length = A.j.re(252216) Then
                 Me.tlcal00101.SelectTab(A.j.re(252220))
-                Dim myMessage12 As DialogResult = MessageBox.Show(A.k.sj(470809), VVC, A.j.re(252224), A.j.re(252228))
+                MessageBox.Show(A.k.sj(470809), VVC, A.j.re(252224), A.j.re(252228))
                 Dim z28 As Boolean = CType(txt4301111, TextBox).Focus()
                 Return isValid
             End If
@@ -49,7 +49,7 @@ Partial Public Class frm_Form18
         ' bounds excluded. It is not gated by rbt4301, so it applies whichever option is chosen.
         If CType(txt4301111, TextBox).Text.Trim.Length < A.j.re(252232) And CType(txt4301111, TextBox).Text.Trim.Length > A.j.re(252236) Then
             Me.tlcal00101.SelectTab(A.j.re(252240))
-            Dim myMessage13 As DialogResult = MessageBox.Show(A.k.sj(470880), VVC, A.j.re(252244), A.j.re(252248))
+            MessageBox.Show(A.k.sj(470880), VVC, A.j.re(252244), A.j.re(252248))
             CType(txt4301111, TextBox).Focus()
             Return isValid
         End If
@@ -59,7 +59,7 @@ Partial Public Class frm_Form18
         If CType(rbt5301, RadioButton).Checked Then
             If CType(rb400804, RadioButton).Checked = CBool(A.j.re(252252)) And CType(rb400806, RadioButton).Checked = CBool(A.j.re(252256)) And CType(rb400808, RadioButton).Checked = CBool(A.j.re(252260)) And CType(rb400810, RadioButton).Checked = CBool(A.j.re(252264)) And CType(rb400812, RadioButton).Checked = CBool(A.j.re(252268)) Then
                 Me.tlcal00101.SelectTab(A.j.re(252272))
-                Dim myMessage8 As DialogResult = MessageBox.Show(A.k.sj(470975), VVC, A.j.re(252276), A.j.re(252280))
+                MessageBox.Show(A.k.sj(470975), VVC, A.j.re(252276), A.j.re(252280))
                 Dim z20 As Boolean = CType(rb400804, RadioButton).Focus()
                 Return isValid
             End If
@@ -69,7 +69,7 @@ Partial Public Class frm_Form18
         If CType(rbt5301, RadioButton).Checked Then
             If Not rb400814.Checked Then
                 Me.tlcal00101.SelectTab(A.j.re(252284))
-                Dim myMessage10 As DialogResult = MessageBox.Show(A.k.sj(471066), VVC, A.j.re(252288), A.j.re(252292))
+                MessageBox.Show(A.k.sj(471066), VVC, A.j.re(252288), A.j.re(252292))
                 Dim z18 As Boolean = rb400814.Focus()
                 Return isValid
             End If
@@ -80,7 +80,7 @@ Partial Public Class frm_Form18
         ' to.
         If CType(txt4301140, TextBox).Text.Trim.Length = A.j.re(252296) Then
             Me.tlcal00101.SelectTab(A.j.re(252300))
-            Dim myMessage21 As DialogResult = MessageBox.Show(A.k.sj(471210), VVC, A.j.re(252304), A.j.re(252308))
+            MessageBox.Show(A.k.sj(471210), VVC, A.j.re(252304), A.j.re(252308))
             Dim z37 As Boolean = CType(txt4301140, TextBox).Focus()
         ElseIf CType(txt4301122, TextBox).Text.Trim.Length = A.j.re(252312) Then
             Me.tlcal00101.SelectTab(A.j.re(252316))
@@ -88,43 +88,43 @@ Partial Public Class frm_Form18
             CType(txt4301122, TextBox).Focus()
         ElseIf CType(cbo4301125, ComboBox).Text.Trim.ToUpper = A.k.sj(368429) Or CType(cbo4301125, ComboBox).Text.Trim.Length = A.j.re(252336) Then
             Me.tlcal00101.SelectTab(A.j.re(252340))
-            Dim myMessage18 As DialogResult = MessageBox.Show(A.k.sj(471522), VVC, A.j.re(252344), A.j.re(252348))
+            MessageBox.Show(A.k.sj(471522), VVC, A.j.re(252344), A.j.re(252348))
             Dim z3 As Boolean = CType(cbo4301125, ComboBox).Focus()
         ElseIf CType(cbo4301171, ComboBox).Text.Trim.ToUpper = A.k.sj(368429) Then
             Me.tlcal00101.SelectTab(A.j.re(252360))
-            Dim myMessage14 As DialogResult = MessageBox.Show(A.k.sj(368464), VVC, A.j.re(252364), A.j.re(252368))
+            MessageBox.Show(A.k.sj(368464), VVC, A.j.re(252364), A.j.re(252368))
             Dim z2 As Boolean = CType(cbo4301171, ComboBox).Focus()
         ElseIf CType(cbo4301180, ComboBox).Text.Trim.ToUpper = A.k.sj(368429) Then
             Me.tlcal00101.SelectTab(A.j.re(252380))
-            Dim myMessage16 As DialogResult = MessageBox.Show(A.k.sj(368630), VVC, A.j.re(252384), A.j.re(252388))
+            MessageBox.Show(A.k.sj(368630), VVC, A.j.re(252384), A.j.re(252388))
             Dim z1 As Boolean = CType(cbo4301180, ComboBox).Focus()
         ElseIf CType(txt4301185, TextBox).Text.Trim.Length = A.j.re(252392) Then
             Me.tlcal00101.SelectTab(A.j.re(252396))
-            Dim myMessage19 As DialogResult = MessageBox.Show(A.k.sj(471694), VVC, A.j.re(252400), A.j.re(252404))
+            MessageBox.Show(A.k.sj(471694), VVC, A.j.re(252400), A.j.re(252404))
             CType(txt4301185, TextBox).Focus()
         ElseIf CType(txt4301185, TextBox).Text.Trim.Length < A.j.re(252408) Then
             Me.tlcal00101.SelectTab(A.j.re(252412))
-            Dim myMessage20 As DialogResult = MessageBox.Show(A.k.sj(368240), VVC, A.j.re(252416), A.j.re(252420))
+            MessageBox.Show(A.k.sj(368240), VVC, A.j.re(252416), A.j.re(252420))
             CType(txt4301185, TextBox).Focus()
         ElseIf CType(txtreg00102, TextBox).Text.Trim.Length = A.j.re(252424) Then
             Me.tlcal00101.SelectTab(A.j.re(252428))
-            Dim myMessage2 As DialogResult = MessageBox.Show(A.k.sj(471882), VVC, A.j.re(252432), A.j.re(252436))
+            MessageBox.Show(A.k.sj(471882), VVC, A.j.re(252432), A.j.re(252436))
             Dim z26 As Boolean = CType(txtreg00102, TextBox).Focus()
         ElseIf Not UserBLL.Vuseregn18(CType(txtreg00102, TextBox).Text.Trim) Then
             Me.tlcal00101.SelectTab(A.j.re(252440))
-            Dim myMessage23 As DialogResult = MessageBox.Show(A.k.sj(294886), VVC, A.j.re(252444), A.j.re(252448))
+            MessageBox.Show(A.k.sj(294886), VVC, A.j.re(252444), A.j.re(252448))
             Dim z27 As Boolean = CType(txtreg00102, TextBox).Focus()
         ElseIf CType(txtreg00102a, TextBox).Text.Trim.Length = A.j.re(252452) Then
             Me.tlcal00101.SelectTab(A.j.re(252456))
-            Dim myMessage5 As DialogResult = MessageBox.Show(A.k.sj(471935), VVC, A.j.re(252460), A.j.re(252464))
+            MessageBox.Show(A.k.sj(471935), VVC, A.j.re(252460), A.j.re(252464))
             CType(txtreg00102a, TextBox).Focus()
         ElseIf CType(txtreg00102b, TextBox).Text.Trim.Length = A.j.re(252468) Then
             Me.tlcal00101.SelectTab(A.j.re(252472))
-            Dim myMessage4 As DialogResult = MessageBox.Show(A.k.sj(471935), VVC, A.j.re(252476), A.j.re(252480))
+            MessageBox.Show(A.k.sj(471935), VVC, A.j.re(252476), A.j.re(252480))
             CType(txtreg00102b, TextBox).Focus()
         ElseIf CType(rb400702, RadioButton).Checked = CBool(A.j.re(252484)) And CType(rb400704, RadioButton).Checked = CBool(A.j.re(252488)) And CType(rb400706, RadioButton).Checked = CBool(A.j.re(252492)) And CType(rb400708, RadioButton).Checked = CBool(A.j.re(252496)) Then
             Me.tlcal00101.SelectTab(A.j.re(252500))
-            Dim myMessage As DialogResult = MessageBox.Show(A.k.sj(472014), VVC, A.j.re(252504), A.j.re(252508))
+            MessageBox.Show(A.k.sj(472014), VVC, A.j.re(252504), A.j.re(252508))
             pnlEntry.Focus()
         ElseIf CType(txtreg00119, TextBox).Text.Trim.Length = A.j.re(252512) Then
             Me.tlcal00101.SelectTab(A.j.re(252516))
@@ -132,7 +132,7 @@ Partial Public Class frm_Form18
             Dim z22 As Boolean = CType(txtreg00119, TextBox).Focus()
         ElseIf CType(txtreg00121, TextBox).Text.Trim.Length = A.j.re(252528) Then
             Me.tlcal00101.SelectTab(A.j.re(252532))
-            Dim myMessage15 As DialogResult = MessageBox.Show(A.k.sj(472220), VVC, A.j.re(252536), A.j.re(252540))
+            MessageBox.Show(A.k.sj(472220), VVC, A.j.re(252536), A.j.re(252540))
             CType(txtreg00121, TextBox).Focus()
         ElseIf CType(txtreg00120, TextBox).Text.Trim.Length = A.j.re(252544) Then
             Me.tlcal00101.SelectTab(A.j.re(252548))
@@ -140,11 +140,11 @@ Partial Public Class frm_Form18
             CType(txtreg00120, TextBox).Focus()
         ElseIf CType(cboreg00124, ComboBox).Text.Trim.ToUpper = A.k.sj(368429) Then
             Me.tlcal00101.SelectTab(A.j.re(252568))
-            Dim myMessage9 As DialogResult = MessageBox.Show(A.k.sj(472458), VVC, A.j.re(252572), A.j.re(252576))
+            MessageBox.Show(A.k.sj(472458), VVC, A.j.re(252572), A.j.re(252576))
             CType(cboreg00124, ComboBox).Focus()
         ElseIf CType(txtreg00141, TextBox).Text.Trim.Length = A.j.re(252580) Then
             Me.tlcal00101.SelectTab(A.j.re(252584))
-            Dim myMessage6 As DialogResult = MessageBox.Show(A.k.sj(472588), VVC, A.j.re(252588), A.j.re(252592))
+            MessageBox.Show(A.k.sj(472588), VVC, A.j.re(252588), A.j.re(252592))
             Dim z10 As Boolean = CType(txtreg00141, TextBox).Focus()
         ElseIf CType(txtreg00141, TextBox).Text.Trim.Length < A.j.re(252596) Then
             Me.tlcal00101.SelectTab(A.j.re(252600))
@@ -161,7 +161,7 @@ Partial Public Class frm_Form18
                 If CType(cbo4001120, ComboBox).Text.Trim = "" Or CType(cbo4001120, ComboBox).Text = A.k.sj(470494) Then
                     If CType(cbo4301171, ComboBox).Text.Trim.ToUpper <> A.k.sj(472740) Then
                         Me.tlcal00101.SelectTab(A.j.re(252636))
-                        Dim myMessage3011 As DialogResult = MessageBox.Show(A.k.sj(472753), VVC, A.j.re(252640), A.j.re(252644))
+                        MessageBox.Show(A.k.sj(472753), VVC, A.j.re(252640), A.j.re(252644))
                         Dim z2904 As Boolean = CType(cbo4001120, ComboBox).Focus()
                         Return isValid
                     End If
@@ -171,7 +171,7 @@ Partial Public Class frm_Form18
             ' Failing it skips every later check and ends at the final Return.
             If CType(cbo4301232138, ComboBox).Text.Trim = "" Or CType(cbo4301232138, ComboBox).Text = A.k.sj(470494) Then
                 Me.tlcal00101.SelectTab(A.j.re(252664))
-                Dim myMessage30111 As DialogResult = MessageBox.Show(A.k.sj(472889), VVC, A.j.re(252668), A.j.re(252672))
+                MessageBox.Show(A.k.sj(472889), VVC, A.j.re(252668), A.j.re(252672))
                 Dim z29041 As Boolean = CType(cbo4301232138, ComboBox).Focus()
             Else
                 ' Runs only when cbo4301232138 has a choice. Under rbt5301 the chosen button sets
@@ -181,7 +181,7 @@ Partial Public Class frm_Form18
                     If CType(rb400806, RadioButton).Checked Then
                         If CType(txt5301141, TextBox).Text.Trim.Length = A.j.re(252676) Then
                             Me.tlcal00101.SelectTab(A.j.re(252680))
-                            Dim myMessage2150 As DialogResult = MessageBox.Show(A.k.sj(473079), VVC, A.j.re(252684), A.j.re(252688))
+                            MessageBox.Show(A.k.sj(473079), VVC, A.j.re(252684), A.j.re(252688))
                             CType(txt5301141, TextBox).Focus()
                             Return isValid
                         End If
@@ -191,13 +191,13 @@ Partial Public Class frm_Form18
                     If CType(rb400808, RadioButton).Checked Or CType(rb400810, RadioButton).Checked Or CType(rb400812, RadioButton).Checked Then
                         If CType(txt5301141, TextBox).Text.Trim.Length = A.j.re(252692) Then
                             Me.tlcal00101.SelectTab(A.j.re(252696))
-                            Dim myMessage2151 As DialogResult = MessageBox.Show(A.k.sj(473079), VVC, A.j.re(252700), A.j.re(252704))
+                            MessageBox.Show(A.k.sj(473079), VVC, A.j.re(252700), A.j.re(252704))
                             Dim z2150 As Boolean = CType(txt5301141, TextBox).Focus()
                             Return isValid
                         End If
                         If CType(txt5301142, TextBox).Text.Trim.Length = A.j.re(252708) Then
                             Me.tlcal00101.SelectTab(A.j.re(252712))
-                            Dim myMessage2152 As DialogResult = MessageBox.Show(A.k.sj(473174), VVC, A.j.re(252716), A.j.re(252720))
+                            MessageBox.Show(A.k.sj(473174), VVC, A.j.re(252716), A.j.re(252720))
                             Dim z2152 As Boolean = CType(txt5301142, TextBox).Focus()
                             Return isValid
                         End If
@@ -206,7 +206,7 @@ Partial Public Class frm_Form18
                         ' and the method returns the starting isValid.
                         If Not rb400811.Checked Then
                             Me.tlcal00101.SelectTab(A.j.re(252724))
-                            Dim myMessage2153 As DialogResult = MessageBox.Show(A.k.sj(473269), VVC, A.j.re(252728), A.j.re(252732))
+                            MessageBox.Show(A.k.sj(473269), VVC, A.j.re(252728), A.j.re(252732))
                             Dim z2151 As Boolean = rb400811.Focus()
                             Return isValid
                         End If
@@ -218,11 +218,11 @@ Partial Public Class frm_Form18
                 ' early.
                 If CType(txt5301141, TextBox).Text.Trim.Length < A.j.re(252736) And CType(txt5301141, TextBox).Text.Trim.Length > A.j.re(252740) Then
                     Me.tlcal00101.SelectTab(A.j.re(252744))
-                    Dim myMessage120014 As DialogResult = MessageBox.Show(A.k.sj(473378), VVC, A.j.re(252748), A.j.re(252752))
+                    MessageBox.Show(A.k.sj(473378), VVC, A.j.re(252748), A.j.re(252752))
                     Dim z120104 As Boolean = CType(txt5301141, TextBox).Focus()
                 ElseIf CType(txt5301142, TextBox).Text.Trim.Length < A.j.re(252756) And CType(txt5301142, TextBox).Text.Trim.Length > A.j.re(252760) Then
                     Me.tlcal00101.SelectTab(A.j.re(252764))
-                    Dim myMessage1202 As DialogResult = MessageBox.Show(A.k.sj(473485), VVC, A.j.re(252768), A.j.re(252772))
+                    MessageBox.Show(A.k.sj(473485), VVC, A.j.re(252768), A.j.re(252772))
                     Dim z1201 As Boolean = CType(txt5301142, TextBox).Focus()
                 Else
                     ' Under rbt5301, txt4301110 must pass its length test and rb400826 must be
@@ -236,7 +236,7 @@ Partial Public Class frm_Form18
                         End If
                         If Not rb400826.Checked Then
                             Me.tlcal00101.SelectTab(A.j.re(252792))
-                            Dim myMessage12240 As DialogResult = MessageBox.Show(A.k.sj(270779), VVC, A.j.re(252796), A.j.re(252800))
+                            MessageBox.Show(A.k.sj(270779), VVC, A.j.re(252796), A.j.re(252800))
                             Dim z2240 As Boolean = rb400826.Focus()
                             Return isValid
                         End If
@@ -249,7 +249,7 @@ Partial Public Class frm_Form18
                         Dim z2147 As Boolean = CType(cb5301130, ComboBox).Focus()
                     ElseIf CType(cbo430111737, ComboBox).Text.Trim = "" Then
                         Me.tlcal00101.SelectTab(A.j.re(252832))
-                        Dim myMessage2148 As DialogResult = MessageBox.Show(A.k.sj(270892), VVC, A.j.re(252836), A.j.re(252840))
+                        MessageBox.Show(A.k.sj(270892), VVC, A.j.re(252836), A.j.re(252840))
                         Dim z2148 As Boolean = CType(cbo430111737, ComboBox).Focus()
                     Else
                         ' Checks that the chosen option agrees with cbo4301171. With rb400804,
@@ -268,7 +268,7 @@ Partial Public Class frm_Form18
                             If CType(rb400810, RadioButton).Checked Or CType(rb400812, RadioButton).Checked Then
                                 If CType(cbo4301171, ComboBox).Text.Trim = hpx.Trim Then
                                     Me.tlcal00101.SelectTab(A.j.re(252872))
-                                    Dim myMessage1699 As DialogResult = MessageBox.Show(A.k.sj(473726), VVC, A.j.re(252876), A.j.re(252880))
+                                    MessageBox.Show(A.k.sj(473726), VVC, A.j.re(252876), A.j.re(252880))
                                     Dim z16929 As Boolean = CType(cbo4301171, ComboBox).Focus()
                                     Return isValid
                                 End If
