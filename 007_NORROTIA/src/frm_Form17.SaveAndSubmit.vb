@@ -145,11 +145,11 @@ Partial Public Class frm_Form17
             thread()
             w.Close()
             Application.DoEvents()
-            Dim MsgBoxres As DialogResult = MessageBox.Show("Data saved successfully.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Data saved successfully.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             w.Close()
             Application.DoEvents()
-            Dim MsgBoxres As DialogResult = MessageBox.Show(objXBRLException.DatabaseError, MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(objXBRLException.DatabaseError, MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         objForm17_BLL = Nothing
         w.Dispose()
@@ -295,7 +295,7 @@ Partial Public Class frm_Form17
         If primarykey > 0 Then
             GenerateXML()
         Else
-            Dim MsgBoxres As DialogResult = MessageBox.Show("Please save the form before generating the XBRL file.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please save the form before generating the XBRL file.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Partial Public Class frm_Form17
                     ' cancelling the dialog or an exception leaves it in TempDoc.
                     File.Delete(strNewfilename)
                 Catch ex As Exception
-                    Dim messagetitle As DialogResult = MessageBox.Show(ex.Message)
+                    MessageBox.Show(ex.Message)
                 End Try
             End If
         Else
@@ -447,7 +447,7 @@ Partial Public Class frm_Form17
                 GenerateFinadvisDetails()
             Else
                 txtFinadvisCIN.Focus()
-                Dim MsgBoxres As DialogResult = MessageBox.Show("Please enter a valid CIN.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter a valid CIN.", MessageTitle_GLOBAL, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
 
@@ -500,7 +500,7 @@ Partial Public Class frm_Form17
             ' one from the wait window, is swallowed.
             If OpenPrerequisite("PREREQUISITE_DOCUMENT", "PREREQUISITE", "PREREQUISITE") Then
                 w.Close()
-                Dim MsgBoxres As DialogResult = MessageBox.Show("The document could not be opened.")
+                MessageBox.Show("The document could not be opened.")
             End If
             Application.DoEvents()
             w.Dispose()

@@ -64,7 +64,7 @@ Partial Public Class frm_Form17
                 'check 1069C28: Attorney's industry code cannot be left blank
                 If txtPOAIndustry1.Text.Trim.Length = 0 Then
                     TabControl1.SelectTab(0)
-                    Dim dsfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C28"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(GetSystemMessage("1069C28"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtPOAIndustry1.Focus()
                     Return 0
                 End If
@@ -90,13 +90,13 @@ Partial Public Class frm_Form17
             ElseIf cboPOBIndustry3.Text.Trim = "" Then
                 'check 1069C49 point 2: Must select industry code
                 TabControl1.SelectTab(1)
-                Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C49"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(GetSystemMessage("1069C49"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cboPOBIndustry3.Focus()
                 Return 0
             ElseIf txtAutho1IndustryA3.Text.Trim.Length = 0 Then
                 'check 1069C50 point 2: Nationality cannot be left blank
                 TabControl1.SelectTab(1)
-                Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C50"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(GetSystemMessage("1069C50"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtAutho1IndustryA3.Focus()
                 Return 0
             Else
@@ -106,7 +106,7 @@ Partial Public Class frm_Form17
                 If cbodeAssessme1.Checked() Then
                     If CDate(cbodeAssessme1.Value.Date) < CDate(dtpFromDate.Value.Date) Then
                         TabControl1.SelectTab(2)
-                        Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C51"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(GetSystemMessage("1069C51"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         cbodeAssessme1.Focus()
                         Return 0
                     End If
@@ -126,14 +126,14 @@ Partial Public Class frm_Form17
                         If CDate(cbodeSubmissionD0.Value.Date) < CDate(cbodeAssessme1.Value.Date) Then
                             'Submission Date cannot be less than assessment period
                             TabControl1.SelectTab(3)
-                            Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1057"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(GetSystemMessage("DIR1057"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             cbodeSubmissionD0.Focus()
                             Return 0
                         End If
                     ElseIf CDate(cbodeSubmissionD0.Value.Date) < CDate(dtpFromDate.Value.Date) Then
                         'Submission Date cannot be less than assessment period
                         TabControl1.SelectTab(3)
-                        Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1057"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(GetSystemMessage("DIR1057"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         cbodeSubmissionD0.Focus()
                         Return 0
                     End If
@@ -143,19 +143,19 @@ Partial Public Class frm_Form17
                 If txtDeclarationName1.Text.Trim.Length = 0 Then
                     '    check 1069C52: Importer cannot be left blank
                     TabControl1.SelectTab(3)
-                    Dim dosfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C52"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(GetSystemMessage("1069C52"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txtDeclarationName1.Focus()
                     Return 0
                 ElseIf ckconfirm.Checked() = 0 Then
                     ' check 1068C53 point 1: You must confirm information is correct
                     TabControl1.SelectTab(3)
-                    Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C53"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(GetSystemMessage("1069C53"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ckconfirm.Focus()
                     Return 0
                 ElseIf cboPositionCapacityBmit.Text.Trim = "" Then
                     ' Must select capacity
                     TabControl1.SelectTab(3)
-                    Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C54"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(GetSystemMessage("1069C54"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     cboPositionCapacityBmit.Focus()
                     Return 0
                 Else
@@ -174,7 +174,7 @@ Partial Public Class frm_Form17
                         ' Submission tax officer signatures  of the legal date
                         If Validate_Char_Day_Month_Year(txtTaxOfficerPartyName1.Text.Trim) = 0 Then
                             TabControl1.SelectTab(3)
-                            Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1058"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(GetSystemMessage("DIR1058"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             txtTaxOfficerPartyName1.Focus()
                             Return 0
                         End If
@@ -185,13 +185,13 @@ Partial Public Class frm_Form17
                     If rxReplacement.IsMatch(txtAppointPositionCapacity.Text.Trim) = True And txtAppointPositionCapacity.Text.Trim.Length > 0 Then
                         ' Nationality of the representative of invalid english
                         TabControl1.SelectTab(3)
-                        Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1052"), GetTitleMsg("DIR1052"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(GetSystemMessage("DIR1052"), GetTitleMsg("DIR1052"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         txtAppointPositionCapacity.Text = ""
                         txtAppointPositionCapacity.Focus()
                     ElseIf rxReplacement.IsMatch(txtAppointPositionCapacity1.Text.Trim) = True And txtAppointPositionCapacity1.Text.Trim.Length > 0 Then
                         ' Nationality of Tax Agents invalid English
                         TabControl1.SelectTab(3)
-                        Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1052"), GetTitleMsg("DIR1052"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(GetSystemMessage("DIR1052"), GetTitleMsg("DIR1052"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                         txtAppointPositionCapacity1.Text = ""
                         txtAppointPositionCapacity1.Focus()
                     Else
@@ -222,7 +222,7 @@ Partial Public Class frm_Form17
                         ' message DIR1045.
                         If cboDepartmentcode1.Text.Trim = "" Then
                             TabControl1.SelectTab(5)
-                            Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("1069C19"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(GetSystemMessage("1069C19"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             cboDepartmentcode1.Focus()
                             Exit Function
                         ElseIf cboPOBIndustry3.Text = GetSystemMessage("DIR1045") Then
@@ -231,11 +231,11 @@ Partial Public Class frm_Form17
                             ' txtLegalPerson is then passed to Validate_Char_Day_Month_Year
                             ' whether or not it is empty.
                             If txtTin1.Text.Trim.Length <> 14 Then
-                                Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1054"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(GetSystemMessage("DIR1054"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 txtTin1.Focus()
                                 Exit Function
                             ElseIf Validate_Char_Day_Month_Year(txtLegalPerson.Text.Trim) = 0 Then
-                                Dim drfs As DialogResult = MessageBox.Show(GetSystemMessage("DIR1055"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(GetSystemMessage("DIR1055"), PublicVar.sTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 txtLegalPerson.Focus()
                                 Exit Function
                             End If
