@@ -280,7 +280,7 @@ Partial Public Class frm_FinParameterNew
                 If vl_ItemCode <> vl_Des1Group2 And vl_ItemCode <> vl_Des2Group2 And vl_ItemCode <> vl_Des3Group2 And vl_ItemCode <> vl_Des4Group2 And vl_ItemCode <> vl_Des5Group2 And astr(Me.xls.ActiveSheet.Range(orderFin._txt_DoKhop_CC & x).Value, "D") < 0 Then
                     waitfrm.Close()
                     Me.xls.ActiveSheet.Range(orderFin._txt_DoKhop_CC & x).Select()
-                    Dim Button As DialogResult = MessageBox.Show(dy.msg_loinhapdu_unit & astr(Me.xls.ActiveSheet.Range("B" & x).Value, "S"), dy.msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(dy.msg_loinhapdu_unit & astr(Me.xls.ActiveSheet.Range("B" & x).Value, "S"), dy.msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
                 ' For rows found in the stored data, the ID cell holds the ID written there by the
