@@ -4,8 +4,8 @@ Imports NORROTIA
 Imports Xunit
 
 Namespace EForms2
-    ''' <summary>Second round of issue 21: the ADT-1 accountant checklist viewer, the MGT-7 shareholding.</summary>
-    Public Class EForms2Round2Tests
+    ''' <summary>The ADT-1 accountant checklist viewer and the MGT-7 shareholding.</summary>
+    Public Class ChecklistAndShareholdingTests
         Inherits EFormTestBase
 
         <Fact>
