@@ -26,7 +26,7 @@ Public Class AuditorComment_Dalc
         Dim db As Boolean
         ' Registers the company database with ConClass, using the shared path, the shared password
         ' and the company password, before any method opens it.
-        db = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, Convert.ToString(DatabaseSetup.DBPwd), Convert.ToString(DatabaseSetup.DBCompPwd), Convert.ToString(DatabaseSetup.DBComp) + Convert.ToString(CompID) + ".mdb")
+        db = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, DatabaseSetup.DBPwd, DatabaseSetup.DBCompPwd, DatabaseSetup.DBComp + Convert.ToString(CompID) + ".mdb")
         ConString = DatabaseSetup.DBComp + CompID.ToString + ".mdb"
     End Sub
 #End Region

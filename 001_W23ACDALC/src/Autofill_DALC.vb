@@ -25,7 +25,7 @@ Public Class Autofill_DALC
         Dim db As Boolean
         ' Registers the company database file with ConClass, using the shared path and passwords,
         ' before the methods open it.
-        db = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, Convert.ToString(DatabaseSetup.DBPwd), Convert.ToString(DatabaseSetup.DBCompPwd), Convert.ToString(DatabaseSetup.DBComp) + Convert.ToString(CompID) + ".mdb")
+        db = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, DatabaseSetup.DBPwd, DatabaseSetup.DBCompPwd, DatabaseSetup.DBComp + Convert.ToString(CompID) + ".mdb")
         ConString = DatabaseSetup.DBComp + CompID.ToString + ".mdb"
     End Sub
 #End Region
