@@ -86,7 +86,7 @@ Public Class Backup_Restore_Dalc
                         str.Append("<ID>" & CStr(de.Key) & "</ID>")
                         ' The Path element holds the value lower-cased, e.g. "C:\Data\ABC" is
                         ' stored as "c:\data\abc".
-                        str.Append("<Path>" & System.Convert.ToString(CStr(de.Value).ToLower) & "</Path>")
+                        str.Append("<Path>" & CStr(de.Value).ToLower & "</Path>")
                         str.Append("</CompanyDB>")
                     End If
                 Next
@@ -96,7 +96,7 @@ Public Class Backup_Restore_Dalc
                 ' plus ".mdb". An empty ht leaves filename as an earlier call set it. There is no
                 ' overwrite, so an existing companyID\01.mdb makes this throw into the inner
                 ' Catch.
-                File.Copy(Application.StartupPath & "\Temp\" & CStr(filename) & ".mdb", Application.StartupPath & "\companyID\01.mdb")
+                File.Copy(Application.StartupPath & "\Temp\" & filename & ".mdb", Application.StartupPath & "\companyID\01.mdb")
 
 
             Catch ex As Exception

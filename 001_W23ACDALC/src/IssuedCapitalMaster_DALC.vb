@@ -48,7 +48,7 @@ Public Class IssuedCapitalMaster_DALC : Inherits BaseDALC
         Dim isExist As Boolean = False
         Try
             dic_tableColumn = New Dictionary(Of String, String)()
-            dic_tableColumn.Add(DBConstants.DB_Comp_IssCaptMast, DatabaseSetup.colAuthCapmsId & " = " & CType(AuthCapMasId, String))
+            dic_tableColumn.Add(DBConstants.DB_Comp_IssCaptMast, DatabaseSetup.colAuthCapmsId & " = " & AuthCapMasId)
             Dim ds As DataSet = GetData(dic_tableColumn, webex)
             If (ds IsNot Nothing) Then
                 If (ds.Tables.Count > 0) Then

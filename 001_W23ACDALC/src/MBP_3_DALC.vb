@@ -26,7 +26,7 @@ Public Class MBP_3_DALC
         ' DBComp followed by the id and ".mdb", so CompID 12 gives DBComp & "12.mdb". The next
         ' line stores the same string.
         Dim bret As Boolean = ConClass.CreateAccessConnection(DatabaseSetup.DBPath, "", DatabaseSetup.DBCompPwd, DatabaseSetup.DBComp & CompID & ".mdb")
-        m_DBConnection = DatabaseSetup.DBComp & CType(CompID, String) & ".mdb"
+        m_DBConnection = DatabaseSetup.DBComp & CompID & ".mdb"
     End Sub
     Protected Overridable Overloads Sub Dispose(ByVal disposing As Boolean)
         If Not Me.disposed Then
