@@ -84,10 +84,10 @@ Public Class Form8_BLL
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
-                        ' -1 is not 6, so the loop ends and the method falls through to its
+                    If varRslt = DialogResult.Retry Then
+                        ' -1 is not Yes, so the loop ends and the method falls through to its
                         ' default result.
                         varRslt = -1
                     Else : ExitApplication()
@@ -100,7 +100,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
     End Function
 
     ''' <summary>
@@ -118,9 +118,9 @@ Public Class Form8_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -131,7 +131,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
     ''' <summary>
@@ -148,9 +148,9 @@ Public Class Form8_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -161,7 +161,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
     ''' <summary>
@@ -178,9 +178,9 @@ Public Class Form8_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -191,7 +191,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
@@ -210,9 +210,9 @@ Public Class Form8_BLL
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -223,7 +223,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
 
     End Function
     Public Function DeleteRank(ByVal id As Integer, ByVal CompId As Integer, ByRef webexception As BrasatiaException.BrasatiaException) As Boolean
@@ -235,9 +235,9 @@ Public Class Form8_BLL
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -248,7 +248,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
 
     End Function
 
@@ -261,9 +261,9 @@ Public Class Form8_BLL
                 Return rsl
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -274,7 +274,7 @@ Public Class Form8_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
 
     End Function
 

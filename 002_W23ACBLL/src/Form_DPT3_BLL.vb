@@ -78,10 +78,10 @@ Public Class Form_DPT3_BLL
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
-                        ' -1 differs from 6, so the loop stops and the function returns its
+                    If varRslt = DialogResult.Retry Then
+                        ' -1 differs from Yes, so the loop stops and the function returns its
                         ' default.
                         varRslt = -1
                     Else : ExitApplication()
@@ -95,7 +95,7 @@ Public Class Form_DPT3_BLL
                 If objDALC IsNot Nothing Then objDALC.Dispose()
                 objDALC = Nothing
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
     End Function
 
     ''' <summary>
@@ -114,9 +114,9 @@ Public Class Form_DPT3_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -127,7 +127,7 @@ Public Class Form_DPT3_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
@@ -141,9 +141,9 @@ Public Class Form_DPT3_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -154,7 +154,7 @@ Public Class Form_DPT3_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
@@ -172,9 +172,9 @@ Public Class Form_DPT3_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -186,7 +186,7 @@ Public Class Form_DPT3_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
@@ -200,9 +200,9 @@ Public Class Form_DPT3_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -213,7 +213,7 @@ Public Class Form_DPT3_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
     ''' <summary>
@@ -230,9 +230,9 @@ Public Class Form_DPT3_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -244,7 +244,7 @@ Public Class Form_DPT3_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
@@ -259,9 +259,9 @@ Public Class Form_DPT3_BLL
                 Return isDeleted
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -274,6 +274,6 @@ Public Class Form_DPT3_BLL
                 If objDALC IsNot Nothing Then objDALC.Dispose()
                 objDALC = Nothing
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
     End Function
 End Class

@@ -50,9 +50,9 @@ Public Class Form_MGT15_BLL
                 Return _Count
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -66,7 +66,7 @@ Public Class Form_MGT15_BLL
                     objDALC = Nothing
                 End If
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
     End Function
 
     ''' <summary>
@@ -82,9 +82,9 @@ Public Class Form_MGT15_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -95,7 +95,7 @@ Public Class Form_MGT15_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
     ''' <summary>
@@ -111,9 +111,9 @@ Public Class Form_MGT15_BLL
                 Return ds
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
-                If varRslt = 3 Then
+                If varRslt = DialogResult.Abort Then
                     varRslt = ShowMessageExit()
-                    If varRslt = 4 Then
+                    If varRslt = DialogResult.Retry Then
                         varRslt = -1
                     Else : ExitApplication()
                     End If
@@ -125,7 +125,7 @@ Public Class Form_MGT15_BLL
             Finally
                 If objDALC IsNot Nothing Then objDALC.Dispose()
             End Try
-        Loop Until (varRslt <> 6)
+        Loop Until (varRslt <> DialogResult.Yes)
         Return ds
     End Function
 
