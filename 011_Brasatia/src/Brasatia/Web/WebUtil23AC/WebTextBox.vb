@@ -520,7 +520,7 @@ Public Property OnLeftRightMoveFocus() As Boolean
                 backsp = Asc(e.KeyChar)
                 ' Backspace searches for the text minus its last character, which is the text
                 ' after deletion when the caret is at the end.
-                If backsp = 8 Then
+                If backsp = Keys.Back Then
                     If Len(Me.Text) > 1 Then
                         SearchListviewItem(Strings.Left(Me.Text, Len(Me.Text) - 1), ColMoveO)
                     End If
