@@ -318,7 +318,7 @@ Public Class FrmDirectorList
     Private Function GetDesigCode(ByVal strDIN As String) As String
         Dim DGCode = ""
         For RCount As Integer = 0 To gdv_DirList.Rows.Count - 1
-            If CStr(gdv_DirList.Rows(RCount).Cells(1).Value) = CStr(strDIN.Trim) Then
+            If CStr(gdv_DirList.Rows(RCount).Cells(1).Value) = strDIN.Trim Then
                 DGCode = CStr(gdv_DirList.Rows(RCount).Cells(4).Value)
                 Exit For
             End If

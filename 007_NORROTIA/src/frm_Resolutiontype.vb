@@ -79,7 +79,7 @@ Public Class frm_Resolutiontype
             OBJ_BrasatiaException = BrasatiaException.BrasatiaException.getNewObject
             OBJ_WordUtility_BLL = New W23ACBLL.WordUtility_BLL
             OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ID = int_TempID
-            OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ResName = CStr(Me.txt_NodeName.Text.Trim)
+            OBJ_WordUtility_BLL.Data_ResolutionTypeMas.ResName = Me.txt_NodeName.Text.Trim
 
             OBJ_WordUtility_BLL.Data_ResolutionTypeMas.Flag_N1 = int_Flag_N1
             OBJ_WordUtility_BLL.AddResolutionTypeMas()
@@ -131,7 +131,7 @@ Public Class frm_Resolutiontype
                 ' ID condition leaves out the row being edited. For example, while editing ID 3
                 ' named "Special", typing "Special" matches only row 3, which is excluded, so it
                 ' is not a duplicate. A new entry has ID 0, so it is compared against every row.
-                Dim DR_ResolutionTypeMasList() As DataRow = DS_ResolutionTypeMas.Tables("ResolutionTypeMas").Select("ResName ='" & CStr(Me.txt_NodeName.Text.Trim).Replace("'", "''") & "' AND ID <>" & CStr(int_TempID))
+                Dim DR_ResolutionTypeMasList() As DataRow = DS_ResolutionTypeMas.Tables("ResolutionTypeMas").Select("ResName ='" & Me.txt_NodeName.Text.Trim.Replace("'", "''") & "' AND ID <>" & CStr(int_TempID))
                 int_Rowcnt = DR_ResolutionTypeMasList.Length
                 If int_Rowcnt > 0 Then
                     CheckResolutionType = True
@@ -194,7 +194,7 @@ Public Class frm_Resolutiontype
         Call DeSelectListView()
         Dim OBJ_SearchListview As SearchListview
         OBJ_SearchListview = New SearchListview
-        OBJ_SearchListview.Search(Me.lvw_templist, CStr(Me.txt_NodeName.Text), 1)
+        OBJ_SearchListview.Search(Me.lvw_templist, Me.txt_NodeName.Text, 1)
         If e.KeyCode = Keys.Down Then
             Me.lvw_templist.Focus()
         End If
