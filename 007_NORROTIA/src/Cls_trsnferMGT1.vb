@@ -152,7 +152,7 @@ Public Class Cls_trsnferMGT1
                                         End If
                                     ElseIf fieldInfo(String1.tagName).Name = "FromName" Then
                                         If A.ea.vxv(memberName, "").ToString().Trim().Length > 0 Then
-                                            A.ec.vzg(DirectCast(fieldInfo(String1.dfHtmlDataString), RtfTreeNode), Convert.ToString(memberName))
+                                            A.ec.vzg(DirectCast(fieldInfo(String1.dfHtmlDataString), RtfTreeNode), memberName)
                                         Else
                                             A.ec.vzg(DirectCast(fieldInfo(String1.dfHtmlDataString), RtfTreeNode), Convert.ToString(""))
                                         End If
