@@ -101,7 +101,7 @@ Public Class Backup_Restore_Dalc
 
             Catch ex As Exception
                 Sucesscopy = False
-                ErrMsg = ex.Message.ToString
+                ErrMsg = ex.Message
             End Try
             ' Reached even when the inner Try failed, so folder.txt is written to Temp before
             ' zipping whenever the outer Try gets this far.
@@ -113,12 +113,12 @@ Public Class Backup_Restore_Dalc
                 oZip.CompressFolderSell32(Application.StartupPath & "\companyID", Application.StartupPath & "\Temp\backup.zip")
             Catch ex As Exception
                 Sucesscopy = False
-                ErrMsg = ex.Message.ToString
+                ErrMsg = ex.Message
             End Try
             oZip = Nothing
             str = Nothing
         Catch ex As Exception
-            ErrMsg = ex.Message.ToString
+            ErrMsg = ex.Message
             Sucesscopy = False
         End Try
         Return Sucesscopy
@@ -169,7 +169,7 @@ Public Class Backup_Restore_Dalc
             End If
         Catch ex As Exception
             Success = False
-            ErrMsg = ex.Message.ToString()
+            ErrMsg = ex.Message
         End Try
         Return iReturnBytes
     End Function

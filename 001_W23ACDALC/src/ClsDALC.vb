@@ -103,8 +103,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            clsDALC.WriteLog(ex.Message.ToString(), "Ulogin", "insertexception")
-            webexc.DatabaseError = ex.Message.ToString()
+            clsDALC.WriteLog(ex.Message, "Ulogin", "insertexception")
+            webexc.DatabaseError = ex.Message
         Finally
             ' Commits only after a successful insert. Any other outcome rolls back, which also
             ' undoes the delete above, so the previous period survives a failed insert. Commit or
@@ -165,8 +165,8 @@ Public Class StorePFX
         Catch ex As Exception
             ' Records the message on the caller's exception object and in the log. Delete_Cert is
             ' forced to False so that Finally rolls back any deletes already made.
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
             Delete_Cert = False
         Finally
             ' The function's own name holds the result, and Finally uses it to choose between
@@ -210,7 +210,7 @@ Public Class StorePFX
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetTime")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetTime")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing
@@ -244,8 +244,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
 
         Finally
 
@@ -303,8 +303,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
         Finally
 
 
@@ -358,8 +358,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
         Finally
 
             Dim val As Boolean = objConnection.Close
@@ -404,8 +404,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
 
         Finally
 
@@ -447,8 +447,8 @@ Public Class StorePFX
                 End If
             End If
         Catch ex As Exception
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "insertexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "insertexception")
         Finally
 
             objConnection.Close()
@@ -477,7 +477,7 @@ Public Class StorePFX
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetUser")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetUser")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing
@@ -509,7 +509,7 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             GetUninstallTime = 0
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetUninstallTime")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetUninstallTime")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing
@@ -546,7 +546,7 @@ Public Class StorePFX
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetCertificateTime")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetCertificateTime")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing
@@ -580,7 +580,7 @@ Public Class StorePFX
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetPFXInfo")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetPFXInfo")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing
@@ -617,8 +617,8 @@ Public Class StorePFX
             End If
         Catch ex As Exception
             checkVal = 2
-            webexc.DatabaseError = ex.Message.ToString()
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "updateexception")
+            webexc.DatabaseError = ex.Message
+            clsDALC.WriteLog(ex.Message, "DALC", "updateexception")
         Finally
 
             objConnection.Close()

@@ -311,7 +311,7 @@ Public Class CompanyMaster
             End If
 
         Catch ae As Exception
-            objException.DatabaseError = ae.Message.ToString
+            objException.DatabaseError = ae.Message
             bReturn = False
             objException.Message = DatabaseSetup.MESSAGE_FAILED
         End Try

@@ -113,7 +113,7 @@ Partial Public Class DatabaseSetup
             SqlQueryValues = Nothing
         Catch ex As Exception
             Err = True
-            objError.DatabaseError = ex.Message.ToString
+            objError.DatabaseError = ex.Message
             objError.Message = "Errors while executing Insert Query "
         End Try
         Return Not Err
@@ -187,7 +187,7 @@ Partial Public Class DatabaseSetup
             SqlQuery = Nothing
         Catch ex As Exception
             Err = True
-            objError.DatabaseError = ex.Message.ToString
+            objError.DatabaseError = ex.Message
             objError.Message = "Errors while executing Insert Query "
         End Try
         Return Not Err
@@ -253,7 +253,7 @@ Partial Public Class DatabaseSetup
                 SqlQueryValues = Nothing
             Catch ex As Exception
                 Err = True
-                objError.DatabaseError = ex.Message.ToString
+                objError.DatabaseError = ex.Message
                 objError.Message = "Errors while executing Insert Query "
             End Try
         Else
@@ -297,7 +297,7 @@ Partial Public Class DatabaseSetup
                     SqlQueryFields = Nothing
                 Catch ex As Exception
                     Err = True
-                    objError.DatabaseError = ex.Message.ToString
+                    objError.DatabaseError = ex.Message
                     objError.Message = "Errors while executing Insert Query "
                 End Try
             ElseIf objEntity.IsDeleteRow() = 2 Then 'purge
@@ -309,7 +309,7 @@ Partial Public Class DatabaseSetup
                     SqlQueryFields = Nothing
                 Catch ex As Exception
                     Err = True
-                    objError.DatabaseError = ex.Message.ToString
+                    objError.DatabaseError = ex.Message
                     objError.Message = "Errors while executing Insert Query "
                 End Try
             Else
@@ -359,7 +359,7 @@ Partial Public Class DatabaseSetup
                     SqlQueryFields = Nothing
                 Catch ex As Exception
                     Err = True
-                    objError.DatabaseError = ex.Message.ToString
+                    objError.DatabaseError = ex.Message
                     objError.Message = "Errors while executing Insert Query "
                 End Try
             End If

@@ -152,7 +152,7 @@ Public Class DirectorMaster
             ' Any exception lands here, including a list that is too short for Item(i); the
             ' driver's text goes to DatabaseError for the caller.
             Me.webexception.Message = Messages.RecordNotInserted
-            Me.webexception.DatabaseError = ex.Message.ToString()
+            Me.webexception.DatabaseError = ex.Message
         Finally
             ' Commits only when the last message is RecordInserted, so one failure anywhere
             ' rolls back every director in the call.
@@ -257,7 +257,7 @@ Public Class DirectorMaster
             End If
         Catch ex As Exception
             Me.webexception.Message = Messages.RecordNotInserted
-            Me.webexception.DatabaseError = ex.Message.ToString()
+            Me.webexception.DatabaseError = ex.Message
         Finally
             ' Commits only when the final Message is RecordInserted; any other value undoes
             ' every row inserted by this call.

@@ -44,7 +44,7 @@ Public Class Restore_tokenDALC
                 dsTemplist = objConnection.GetDataSet(objcmd, Mappingtable, Fieldtable)
             End If
         Catch ex As Exception
-            clsDALC.WriteLog(ex.Message.ToString(), "DALC", "GetPFXInfo")
+            clsDALC.WriteLog(ex.Message, "DALC", "GetPFXInfo")
         Finally
             Dim val As Boolean = objConnection.Close
             objcmd = Nothing

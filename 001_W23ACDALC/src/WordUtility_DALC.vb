@@ -176,7 +176,7 @@ Public Class WordUtility_DALC
             ' provider's message is copied into DatabaseError, and the failure Message makes
             ' Finally roll back.
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -564,7 +564,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -713,7 +713,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -877,7 +877,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -993,7 +993,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -1107,7 +1107,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -1247,7 +1247,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -1336,7 +1336,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
         Finally
             in_user_conobj.Close()
             objcmd = Nothing
@@ -1382,7 +1382,7 @@ Public Class WordUtility_DALC
             ' The same failure constant used by the insert methods is reused here, and the
             ' provider message goes to DatabaseError.
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
             Dim bool_close As Boolean = conobj.Close()
@@ -1458,7 +1458,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
 
@@ -1587,7 +1587,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
         Finally
             in_user_conobj.Close()
             objcmd = Nothing
@@ -1628,7 +1628,7 @@ Public Class WordUtility_DALC
 
         Catch ex As Exception
             lc_webexception.Message = Utility23AC.MSG_ROW_INSERTFAILED
-            lc_webexception.DatabaseError = ex.Message.ToString()
+            lc_webexception.DatabaseError = ex.Message
 
         Finally
             Dim bool_close As Boolean = conobj.Close()
