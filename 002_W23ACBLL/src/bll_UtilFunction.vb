@@ -66,7 +66,7 @@ Public Class bll_UtilFunction : Implements IDisposable
 
     Public Function ShowMessageError(ByVal ex As Exception, ByVal ErrorCaption As String) As DialogResult
         ' Offers Retry and Cancel, so callers loop again only on Retry.
-        Return MessageBox.Show(ex.Message.ToString(), ErrorCaption, MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
+        Return MessageBox.Show(ex.Message, ErrorCaption, MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
     End Function
 
     Public Function ShowMessageError(ByVal ex As Exception) As DialogResult

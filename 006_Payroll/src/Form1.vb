@@ -109,7 +109,7 @@ Public Class Form1
             Loop
             WriteLog(sUrl.ToString().Substring(sUrl.LastIndexOf("/") + 1).ToString() + " Download Complete")
         Catch ex As Exception
-            WriteLog(ex.Message.ToString() + ":Download")
+            WriteLog(ex.Message + ":Download")
         End Try
     End Sub
     Private Sub AsynDownload(ByVal ar As IAsyncResult)

@@ -151,7 +151,7 @@ Public Class Form1
             End While
             WriteLog(sUrl.ToString.Substring(sUrl.LastIndexOf("/") + 1).ToString + " Download Complete")
         Catch ex As Exception
-            WriteLog(ex.Message.ToString + ":" + "Download")
+            WriteLog(ex.Message + ":" + "Download")
             isSucess = False
         End Try
     End Function

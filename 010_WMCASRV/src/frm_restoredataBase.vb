@@ -194,7 +194,7 @@ Public Class frm_restoredataBase
                 ' message, empties the backup list and nothing is unpacked.
                 System.IO.File.Copy(str_ConpressFile, System.Windows.Forms.Application.StartupPath & "\Backup.cda", True)
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message)
                 Me.LvwFileToRestore.Items.Clear()
                 Exit Sub
             End Try
