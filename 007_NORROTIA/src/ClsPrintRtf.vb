@@ -220,7 +220,7 @@ Public Class ClsPrintRtf
                     MessageBox.Show("Save Fail")
                 End Try
             Catch ex As Exception
-                MsgBox(ex.Message.ToString())
+                MsgBox(ex.Message)
             End Try
         Catch ex As Exception
         End Try
@@ -332,7 +332,7 @@ Public Class ClsPrintRtf
                                 svfilesavergb.SaveRtf(Wtemplatefilepath & "\" & FName)
                                 LoadRptInFrm = True
                             Catch ex As Exception
-                                MsgBox(ex.Message.ToString())
+                                MsgBox(ex.Message)
                             End Try
                         Catch ex As Exception
                         End Try
@@ -390,10 +390,10 @@ Public Class ClsPrintRtf
                     svfilesavergb.SaveRtf(Savefilename)
                     AddValueWithCtrl = True
                 Catch ex As Exception
-                    MsgBox(ex.Message.ToString())
+                    MsgBox(ex.Message)
                 End Try
             Catch ex As Exception
-                MsgBox(ex.Message.ToString())
+                MsgBox(ex.Message)
             End Try
         Catch ex As Exception
         End Try

@@ -408,7 +408,7 @@ Public Class FormINC29ParposedName
             If _wait IsNot Nothing Then
                 _wait.Close()
             End If
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

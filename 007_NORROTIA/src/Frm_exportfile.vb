@@ -93,7 +93,7 @@ Public Class Frm_exportfile
             Me.Close()
 
         Catch ex As Exception
-            Dim resul As DialogResult = MessageBox.Show(ex.Message.ToString, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim resul As DialogResult = MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If keyStore IsNot Nothing Then keyStore.Close()
         End Try

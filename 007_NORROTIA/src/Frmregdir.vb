@@ -435,7 +435,7 @@ Public Class Frmregdir
             oSplash = New frm_wait
             oSplash.Show()
             Application.DoEvents()
-            strCin = Me.CmbdirName.Text.ToString.Trim.Substring(Me.CmbdirName.Text.ToString.Trim.LastIndexOf("(") + 1, Me.CmbdirName.Text.ToString.Trim.LastIndexOf(")") - (Me.CmbdirName.Text.ToString.Trim.LastIndexOf("(") + 1))
+            strCin = Me.CmbdirName.Text.Trim.Substring(Me.CmbdirName.Text.Trim.LastIndexOf("(") + 1, Me.CmbdirName.Text.Trim.LastIndexOf(")") - (Me.CmbdirName.Text.Trim.LastIndexOf("(") + 1))
             ReadMysqldata(strCin)
             Application.DoEvents()
         Catch

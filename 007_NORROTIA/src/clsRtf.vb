@@ -204,7 +204,7 @@ Public Class ClsRtf
                     Dim drfile As DialogResult = MessageBox.Show("Unable to save the report")
                 End Try
             Catch ex As Exception
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
             End Try
         Catch ex As Exception
         End Try
@@ -308,7 +308,7 @@ Public Class ClsRtf
             Dim report As Integer = mRtfTree.LoadRtfFile(FName)
         Catch ex As Exception
             ReturnVal = False
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
             Return ReturnVal
         End Try
 
@@ -342,7 +342,7 @@ Public Class ClsRtf
                     Throw
                 End Try
             Catch ex As Exception
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
             End Try
         Catch ex As Exception
         End Try

@@ -944,7 +944,7 @@ Public Class frm_ADTRpt
                 If htdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
                     For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
-                        If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
+                        If (objBookMark.Range.Text.Trim.Length > 0) Then
                             If (htdata.Contains(objBookMark.Name)) Then
                                 Dim bkName As String = objBookMark.Name
                                 Dim bkRange As Word.Range = objBookMark.Range
@@ -974,7 +974,7 @@ Public Class frm_ADTRpt
                 If bookmarkwithdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
                     For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
-                        If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
+                        If (objBookMark.Range.Text.Trim.Length > 0) Then
                             If (bookmarkwithdata.Contains(objBookMark.Name)) Then
                                 Dim bkName As String = objBookMark.Name
                                 Dim bkRange As Word.Range = objBookMark.Range
@@ -1089,7 +1089,7 @@ Public Class frm_ADTRpt
                 If htdata.Count > 0 Then
                     objDoc = FrmOI.ActiveDocument
                     For Each objBookMark As Word.Bookmark In New List(Of Word.Bookmark)(objDoc.Bookmarks.Cast(Of Word.Bookmark)())
-                        If (objBookMark.Range.Text.ToString.Trim.Length > 0) Then
+                        If (objBookMark.Range.Text.Trim.Length > 0) Then
                             If (htdata.Contains(objBookMark.Name)) Then
                                 Dim bkName As String = objBookMark.Name
                                 Dim bkRange As Word.Range = objBookMark.Range

@@ -236,7 +236,7 @@ Public Class frm_Form32_IntrstInOthrEntities
             ' stay open behind the error.
             frmWait.Dispose()
             Application.DoEvents()
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
         grd_InterestDetails.AllowUserToAddRows = False
 

@@ -85,7 +85,7 @@ Public Class frm_OpenDialog
                 Me.Close()
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Import", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Import", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txt_Pwd.Text = ""
             txt_Path.Focus()
         End Try

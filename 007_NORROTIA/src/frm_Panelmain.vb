@@ -1167,7 +1167,7 @@ Public Class frm_Panelmain
                     For Each item In Module1Quick(doc.Bookmarks)
                         ' Bookmarks with blank text are skipped, matching the filter in
                         ' Module1Quick.
-                        If item.Range.Text.ToString().Trim().Length > 0 Then
+                        If item.Range.Text.Trim().Length > 0 Then
                             If myNewTable.Contains(item.Name) Then
                                 ' The value is looked up by the trimmed name. A Nothing value
                                 ' concatenated with " " writes a single space.

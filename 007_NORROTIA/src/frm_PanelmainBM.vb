@@ -1026,7 +1026,7 @@ Public Class frm_PanelmainBM
         If htData.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
           For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
-            If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
+            If objBookmark.Range.Text.Trim.Length > 0 Then
               If htData.Contains(objBookmark.Name) Then
                 ' The lookup uses the trimmed name, while the Contains check above uses the
                 ' untrimmed one.
@@ -1062,7 +1062,7 @@ Public Class frm_PanelmainBM
         If bookmarkwithdata.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
           For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
-            If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
+            If objBookmark.Range.Text.Trim.Length > 0 Then
               If bookmarkwithdata.Contains(objBookmark.Name) Then
                 Dim bkName As String = objBookmark.Name
                 Dim bkRange As Word.Range = objBookmark.Range
@@ -1220,7 +1220,7 @@ Public Class frm_PanelmainBM
         If htData.Count > 0 Then
           wordcurrentdoc = XDoc.ActiveDocument
           For Each objBookmark In New List(Of Word.Bookmark)(wordcurrentdoc.Bookmarks.Cast(Of Word.Bookmark)())
-            If objBookmark.Range.Text.ToString.Trim.Length > 0 Then
+            If objBookmark.Range.Text.Trim.Length > 0 Then
               If htData.Contains(objBookmark.Name) Then
                 Dim bkName As String = objBookmark.Name
                 Dim bkRange As Word.Range = objBookmark.Range

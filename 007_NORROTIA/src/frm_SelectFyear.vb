@@ -32,7 +32,7 @@ Public Class frm_SelectFyear
                 Dim res As DialogResult = MessageBox.Show("Please Select Financial Year.", frm_main.DefaultMessageboxcaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, If(ex.InnerException IsNot Nothing, ex.InnerException.Message.ToString, frm_main.DefaultMessageboxcaption), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.Message, frm_main.DefaultMessageboxcaption), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

@@ -84,9 +84,9 @@ Public Class frm_SelectdelFyear
             ' When there is an inner exception, its message becomes the box caption in place of
             ' Var_c.
             If ex.InnerException IsNot Nothing Then
-                MessageBox.Show(ex.Message.ToString(), ex.InnerException.Message.ToString(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, ex.InnerException.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                MessageBox.Show(ex.Message.ToString(), Var_c, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, Var_c, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
 

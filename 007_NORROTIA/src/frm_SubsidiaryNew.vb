@@ -276,7 +276,7 @@ Partial Public Class frm_SubsidiaryNew
         Catch ex As Exception
             wait.Close()
             Application.DoEvents()
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

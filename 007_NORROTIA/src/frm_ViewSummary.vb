@@ -366,7 +366,7 @@ Public Class frm_ViewSummary
             End Try
         Catch ex As Exception
             ' Reached only if the inner Catch itself throws.
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
     End Sub
 

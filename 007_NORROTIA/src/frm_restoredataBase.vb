@@ -477,7 +477,7 @@ Public Class frm_restoredataBase
                 ' Restore_Company.zip already exists.
                 File.Copy(VhPath, Application.StartupPath + "\Restore_Company.zip", True)
             Catch e As Exception
-                Dim msg As DialogResult = MessageBox.Show(e.Message.ToString())
+                Dim msg As DialogResult = MessageBox.Show(e.Message)
             End Try
 
             Dim _zip As New ClsZip32()
