@@ -92,7 +92,7 @@ Public Class ProductMaster_DALC
                 Wcom.Parameters.AddWithValue("@productCode", productCode.Trim)
                 Wcom.Parameters.AddWithValue("@ProductName", If(ProductName, String.Empty))
                 count = Wcon.ExecuteScalar(Wcom)
-                If CInt(count) > 0 Then
+                If count > 0 Then
                     flg = True
                 End If
             End If
@@ -126,7 +126,7 @@ Public Class ProductMaster_DALC
                 Wcom.Parameters.AddWithValue("@productCode", productCode.Trim)
                 Wcom.Parameters.AddWithValue("@ProductName", If(ProductName, String.Empty))
                 count = Wcon.ExecuteScalar(Wcom)
-                If CInt(count) > 0 Then
+                If count > 0 Then
                     flg = True
                 End If
             End If

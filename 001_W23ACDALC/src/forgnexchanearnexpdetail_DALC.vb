@@ -146,7 +146,7 @@ Public Class forgnexchanearnexpdetail_DALC
         Try
             If objcon.Open Then
                 objcmd = New OleDbCommand
-                alstOLEDBQueries.Add("select * from tbl_forgn_exchange where Fyear=" & CInt(FYear) & " and FrmType='" & FrmType.Trim.Replace("'", "''") & "'")
+                alstOLEDBQueries.Add("select * from tbl_forgn_exchange where Fyear=" & FYear & " and FrmType='" & FrmType.Trim.Replace("'", "''") & "'")
                 ' The detailed profit and loss screen reads the rows as table Forgnexchanearnexpdetail.
                 alstOLEDBQueries_ColNames.Add("Forgnexchanearnexpdetail")
 
@@ -182,7 +182,7 @@ Public Class forgnexchanearnexpdetail_DALC
                     objcmd.CommandType = CommandType.Text
                     ' Uses the same trimming and quote doubling as GetData, so both methods
                     ' address the same rows for a given FrmType.
-                    objcmd.CommandText = "DELETE FROM tbl_forgn_exchange WHERE fyear=" & CInt(FYear) & " and FrmType='" & FrmType.Trim.Replace("'", "''") & "'"
+                    objcmd.CommandText = "DELETE FROM tbl_forgn_exchange WHERE fyear=" & FYear & " and FrmType='" & FrmType.Trim.Replace("'", "''") & "'"
                     If objcon.ExecuteNonQuery(objcmd) > 0 Then
                         boolFlag = True
                     Else
