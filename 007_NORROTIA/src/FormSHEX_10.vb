@@ -858,7 +858,7 @@ Public Class FormSHEX_10
 
                 Try
 
-                    Marshal.ReleaseComObject(CType(objSelection, Object))
+                    Marshal.ReleaseComObject(objSelection)
                     Marshal.ReleaseComObject(CType(myDoc, Object))
                     Marshal.ReleaseComObject(CType(mysheet, Object))
 
@@ -881,7 +881,7 @@ Public Class FormSHEX_10
 
             If (objSelection IsNot Nothing) Then
 
-                Marshal.ReleaseComObject(CType(objSelection, Object))
+                Marshal.ReleaseComObject(objSelection)
 
             End If
 

@@ -84,7 +84,7 @@ Public Class Frm_Designationmas
 
         objWait = New frm_wait
         objWait.Show()
-        If CInt(desigCode) = 0 Then
+        If desigCode = 0 Then
             writefile()
         Else
             updatefile()
