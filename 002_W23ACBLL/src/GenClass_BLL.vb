@@ -56,7 +56,7 @@ Partial Public Class GenClass_BLL
                     valPort = CInt(Val(elemlists(0).InnerText))
 
                 Catch ex As Exception
-                    Dim re As DialogResult = ShowMessageError(ex, "22")
+                    ShowMessageError(ex, "22")
                 End Try
 
                 Dim CommString(4) As String

@@ -191,7 +191,7 @@ Public Class ProductMaster_BLL
             Catch ex As Exception
                 ' The answer from the error dialog goes into a local that is never read; the
                 ' stored dialog answer is cleared so the loop ends.
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error while checking Product exist")
+                ShowMessageError(ex, "Error while checking Product exist")
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()

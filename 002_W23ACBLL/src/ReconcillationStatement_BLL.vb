@@ -50,7 +50,7 @@ Public Class ReconcillationStatement_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                ShowMessageError(ex, cCannotInsert)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
