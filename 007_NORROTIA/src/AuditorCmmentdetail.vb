@@ -24,7 +24,7 @@ Public Class AuditorCmmentdetail
         g_Frm_Dir_Aud_Con.txtdetail = txt_Auditorcmt_detail.Text
         txt_Auditorcmt_detail.Text = ""
 
-        Dim Mdg As DialogResult = MessageBox.Show(MsgList.AuditorCmmentdetail, gc_msgcaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(MsgList.AuditorCmmentdetail, gc_msgcaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Me.Close()
 

@@ -340,7 +340,7 @@ Public Class ClsImportNewMGT7
                         If MessageBox.Show("Other year can not import. Do you Wish to Continue Import form using year selection?", CommanFunction.MsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                             Dim ImportOthrYear As New Frm_NewImportMGT_7
                             ImportOthrYear.SendOption(companyId, getYear, XmlPath)
-                            Dim Rslt As DialogResult = ImportOthrYear.ShowDialog()
+                            ImportOthrYear.ShowDialog()
                             Msg = ImportOthrYear.msg1
                             ImportOthrYear = Nothing
                         End If

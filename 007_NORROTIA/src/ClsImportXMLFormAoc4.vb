@@ -275,7 +275,7 @@ Partial Public Class ClsImportXMLFormAoc4
                             ' Replacement is handed to frm_ImportExitCase along with the found
                             ' company id, the year and the original document.
                             fmExist.SendOption("AOC2", _LocalTmpCompId, liFinYear, XmlPath)
-                            Dim lsres As DialogResult = fmExist.ShowDialog()
+                            fmExist.ShowDialog()
                             fmExist.Dispose()
                             fmExist = Nothing
                         End If
@@ -318,12 +318,12 @@ Partial Public Class ClsImportXMLFormAoc4
                             Dim lsMsg As String = ""
                             If FunValidateImport(lsMsg) Then
                                 FunctionDirectInsertRecord()
-                                Dim lsResult As DialogResult = MessageBox.Show("XML data imported successfully.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show("XML data imported successfully.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
-                                Dim lsError As DialogResult = MessageBox.Show(lsMsg, GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show(lsMsg, GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End If
                         Else
-                            Dim lsExists As DialogResult = MessageBox.Show("Financial data already exists in system for this ROC XML.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("Financial data already exists in system for this ROC XML.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                 End If
@@ -332,7 +332,7 @@ Partial Public Class ClsImportXMLFormAoc4
             frmWait.Dispose()
             Application.DoEvents()
         Else
-            Dim lsInvalid As DialogResult = MessageBox.Show("Please select a valid ROC XML file.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("Please select a valid ROC XML file.", GlobalErrorHeading, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
 

@@ -293,7 +293,7 @@ Public Class ClsInvest
         Else
             ' Shown only when the template is missing. No file is written, but the path is still
             ' returned below.
-            Dim t As DialogResult = MessageBox.Show("Cannot find the Source file Template.rtf in the template folder. Please add the file in the location or contact the support team for assistance. ", GlobalVariables.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Cannot find the Source file Template.rtf in the template folder. Please add the file in the location or contact the support team for assistance. ", GlobalVariables.AppTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Return outdir & "\" & FName
     End Function

@@ -344,7 +344,7 @@ Public Class ClsPrintRtf
 
             End Try
         Else
-            Dim response As DialogResult = MessageBox.Show("Sorry, Cannot find the Template File." & vbCrLf & "Please Select the other template file.", str_GenMsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+            MessageBox.Show("Sorry, Cannot find the Template File." & vbCrLf & "Please Select the other template file.", str_GenMsgTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
 
         End If
 

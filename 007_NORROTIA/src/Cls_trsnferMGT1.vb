@@ -202,7 +202,7 @@ Public Class Cls_trsnferMGT1
             Catch ex As Exception
             End Try
         Else
-            Dim dr As DialogResult = MessageBox.Show(Convert.ToString("There is no template form File "), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Convert.ToString("There is no template form File "), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         ' The path is returned in every case, including a missing template or a failed save, so
         ' the file it names may not exist on disk.

@@ -540,7 +540,7 @@ Public Class ClsdirReport
         Else
             ' The dialog result is not checked; after the message the method still falls through
             ' to return the output path.
-            Dim rslt As DialogResult = MessageBox.Show("Template file is missing.Kindly copy template files to the location", MB_EXCLAMATION, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("Template file is missing.Kindly copy template files to the location", MB_EXCLAMATION, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         ' Reached on every path except a failed load or save, with the export folder and FName
         ' joined by a backslash.

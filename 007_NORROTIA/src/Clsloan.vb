@@ -271,7 +271,7 @@ Public Class Clsloan
         Else
             ' Only the missing-template case tells the user anything; the output path is still
             ' returned afterwards.
-            Dim dr As DialogResult = MessageBox.Show("File not found", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("File not found", msgtitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Return opath & "/" & FName
     End Function

@@ -371,7 +371,7 @@ Public Class ClsprintKmp
 
             ' With the template missing, only this warning is shown; no file is produced, but the
             ' path below is still returned.
-            Dim dr As DialogResult = MessageBox.Show("要使用的帮教卡模板" & "" & "丢失，请先将帮教卡放置在欲用路径中再行生成帮教卡！", gs_SubSysMessageTipString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show("要使用的帮教卡模板" & "" & "丢失，请先将帮教卡放置在欲用路径中再行生成帮教卡！", gs_SubSysMessageTipString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         ' Always the output folder plus FName, built the same way as the save path.
         Return outdir & "\" & FName

@@ -157,7 +157,7 @@ Partial Public Class frm_Form32
             If __nf299791cddd3d6664f667084.Item(__gdv_DIRAPLCHK, e.RowIndex).Value = True Then
                 If CheckNull(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_INT_IN_OTH_ENT_CODEA).Value, "__gdv_ValCode").ToString.Trim.Length = 0 Then
 
-                    Dim saveselection As System.Windows.Forms.DialogResult = MessageBox.Show(NO_CHANGE_RULE_FOR_ADDITION, ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(NO_CHANGE_RULE_FOR_ADDITION, ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 ElseIf CheckNull(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_FOTR_RPTCODEA).Value, "__gdv_ValCode") = 1 Then
 
@@ -165,7 +165,7 @@ Partial Public Class frm_Form32
                     ' The row's Tag is cast to an ArrayList and handed to the dialog, so the Tag
                     ' must be Nothing or an ArrayList or the cast throws.
                     frm_Form32_IntrstInOthrEntities_obj.Sendoption(CInt(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_DIRCODEA).Value), bfq, bfj, CStr(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_DIRIDDNA).Value), CStr(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_ENTITY_NM).Value), CInt(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_RNO_TYP_DTLA).Value), CType(__nf299791cddd3d6664f667084.Rows(bfq).Tag, ArrayList), bfh, bfi)
-                    Dim m_addresult As System.Windows.Forms.DialogResult = frm_Form32_IntrstInOthrEntities_obj.ShowDialog()
+                    frm_Form32_IntrstInOthrEntities_obj.ShowDialog()
                     frm_Form32_IntrstInOthrEntities_obj = Nothing
                 Else
                     MessageBox.Show(NO_CHANGE_RULE_FOR_ADDITION, ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -173,7 +173,7 @@ Partial Public Class frm_Form32
 
             Else
                 Dim n As MessageBoxButtons = MessageBoxButtons.OK
-                Dim m As System.Windows.Forms.DialogResult = MessageBox.Show(NO_DATA_TO_DISPLAY, ALERT_XBRL, n, MessageBoxIcon.Error)
+                MessageBox.Show(NO_DATA_TO_DISPLAY, ALERT_XBRL, n, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class frm_Form32
                         Process.Start(m_SaveFileDialog.FileName)
                         File.Delete(m_strDestPath)
                     Catch ex As Exception
-                        Dim f As System.Windows.Forms.DialogResult = MessageBox.Show(ex.Message)
+                        MessageBox.Show(ex.Message)
                     End Try
                 End If
             Else

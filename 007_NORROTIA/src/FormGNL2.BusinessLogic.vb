@@ -287,7 +287,7 @@ Partial Public Class frm_FormGNL2
             ' any exception disposes the window and is shown in a message.
             If (getval("a", "a", "a")) Then
                 frm.Close()
-                Dim dr As DialogResult = MessageBox.Show("The Form 8833 is Disabled.")
+                MessageBox.Show("The Form 8833 is Disabled.")
             End If
             Application.DoEvents()
             frm.Dispose()

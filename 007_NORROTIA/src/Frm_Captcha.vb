@@ -42,7 +42,7 @@ Public Class frm_Captcha
         ' Input is trimmed first and must be at least six characters long; longer input is
         ' accepted. Example: " ab12c " trims to five characters and is refused.
         If Txt_Captch.Text.Trim.Length < 6 Then
-            Dim dialResults As DialogResult = MessageBox.Show("Please insert a six digit CAPCHA to proceed.", "Invalid CAPCHA", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please insert a six digit CAPCHA to proceed.", "Invalid CAPCHA", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Txt_Captch.Focus()
         Else
             ' The code is stored before Close so that it remains readable after the dialog ends.

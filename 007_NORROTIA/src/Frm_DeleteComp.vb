@@ -69,7 +69,7 @@ Public Class Frm_DeleteComp
             End If
             Exit Sub
         Else
-            Dim D As DialogResult = MessageBox.Show(MESSAGE4002, _msgCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(MESSAGE4002, _msgCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
 

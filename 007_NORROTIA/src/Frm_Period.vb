@@ -168,7 +168,7 @@ Public Class Frm_Period
 
         End If
         If Me.dt_finyearPeriodTo.Checked = False Then
-            Dim dRes As DialogResult = MessageBox.Show("Please select the previous year date.", Param.CompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please select the previous year date.", Param.CompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Me.dt_finyearPeriodTo.Focus()
             Exit Function
@@ -211,7 +211,7 @@ Public Class Frm_Period
                 oBllInfo = Nothing
                 wait.Dispose()
                 Application.DoEvents()
-                Dim DRes As DialogResult = MessageBox.Show(oException.DatabaseError, Param.CompanyName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                MessageBox.Show(oException.DatabaseError, Param.CompanyName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
             End If
         End If

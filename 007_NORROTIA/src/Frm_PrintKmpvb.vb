@@ -84,7 +84,7 @@ Public Class Frm_PrintKmpvb
                             ObjS = New frm_PdfSign()
                             ObjS.SendOption(Pdfname, objsave.FileName, 2)
 
-                            Dim g As DialogResult = ObjS.ShowDialog
+                            ObjS.ShowDialog
                             If ObjS.IsProcessdone = True Then
                                 If System.IO.File.Exists(objsave.FileName) = True Then
                                     Diagnostics.Process.Start(objsave.FileName)

@@ -881,7 +881,7 @@ Public Class Frm_appAuditor
 
                             Dim SignPdf As New SignPDFNew.frm_PdfSign
                             SignPdf.SendOption(tmppdfpath, savefiledlg.FileName, 3)
-                            Dim ok As DialogResult = SignPdf.ShowDialog()
+                            SignPdf.ShowDialog()
                             If SignPdf.IsProcessdone Then
                                 If System.IO.File.Exists(savefiledlg.FileName) Then
                                     Process.Start(savefiledlg.FileName)

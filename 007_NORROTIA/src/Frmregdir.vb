@@ -373,7 +373,7 @@ Public Class Frmregdir
                         Dim fr As New frm_Descrpititon
                         fr.txt_FootNote.Text = ReadData.gstring(Me.grd_InterestDetails.Rows(e.RowIndex).Cells(Column4.Index).Tag)
                         fr.SendOption("address of the director")
-                        Dim drlt As DialogResult = fr.ShowDialog()
+                        fr.ShowDialog()
                 End Select
             End If
         Catch ex As Exception
@@ -511,7 +511,7 @@ Public Class Frmregdir
         Dim intresult As Integer
 
         If Me.strTIN.Trim.Length = 0 Or Me.strIPNum.Trim.Length = 0 Then
-            Dim Msg_1 As DialogResult = MessageBox.Show("Please fill the Financial Year and Director's name/Enter the relevant individual Details in Basic Data entry form, to get the exact details from DCA portal. Then click Get Details button.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Please fill the Financial Year and Director's name/Enter the relevant individual Details in Basic Data entry form, to get the exact details from DCA portal. Then click Get Details button.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
         oSplash = New frm_wait

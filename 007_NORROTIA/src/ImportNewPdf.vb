@@ -134,7 +134,7 @@ Partial Public Class ImportNewPdf
                             ' The wait form is closed before the modal dialog opens, so only the
                             ' dialog is on screen.
                             _frm_wait.Close()
-                            Dim dr1 As DialogResult = frm_ImportExitNew.ShowDialog()
+                            frm_ImportExitNew.ShowDialog()
                             ' After the dialog closes, its Msg1 becomes the result message.
                             Msg = frm_ImportExitNew.Msg1
                             frm_ImportExitNew.Dispose()

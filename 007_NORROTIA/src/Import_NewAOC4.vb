@@ -62,13 +62,13 @@ Public Class Import_NewAOC4
                         isImported = 1
                         varImportPdf = Nothing
                     ElseIf GetNodeValue("DocType") = "" Then
-                        Dim msgResult As DialogResult = MessageBox.Show("Invalid file type.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Invalid file type.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                     If isImported Then
                         ' A slash in varSerial after the import is what triggers the
                         ' duplicate-serial message.
                         If varSerial IsNot Nothing AndAlso varSerial.Contains("/") Then
-                            Dim serialResult As DialogResult = MessageBox.Show("Serial No Already Exists", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("Serial No Already Exists", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
 
@@ -89,7 +89,7 @@ Public Class Import_NewAOC4
             Dim frm As New frm_multi_import
 
             frm.SendOption(fileList)
-            Dim opt As DialogResult = frm.ShowDialog()
+            frm.ShowDialog()
             frm = Nothing
         End If
     End Sub

@@ -260,7 +260,7 @@ Public Class ListTransferdetail
         Else
             ' With no selection the wait form is dropped and this list is shown again so a row can
             ' be picked.
-            Dim res As DialogResult = MessageBox.Show("Please select a transfer to update.", Common.MBC_Headder, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please select a transfer to update.", Common.MBC_Headder, MessageBoxButtons.OK, MessageBoxIcon.Information)
             waitfrm.Dispose()
             System.Windows.Forms.Application.DoEvents()
             Me.Show()

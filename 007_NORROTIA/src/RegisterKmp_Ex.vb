@@ -889,7 +889,7 @@ Public Class RegisterKmp_Ex
         If cmb_NameOfDir.SelectedIndex >= 0 Then
             Dim frmx As New Frm_PrintKmpvb
             frmx.sendoption(cmb_NameOfDir.Text, CInt(cmb_NameOfDir.ItemData(cmb_NameOfDir.SelectedIndex)))
-            Dim myx122Result As System.Windows.Forms.DialogResult = frmx.ShowDialog()
+            frmx.ShowDialog()
             frmx = Nothing
         Else
             Dim result As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(KmpMessages.SelectDirectory)

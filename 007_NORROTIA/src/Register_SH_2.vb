@@ -435,7 +435,7 @@ Public Class Register_SH_2
                         Call AddMasterData()
                         frm.Close()
                         Application.DoEvents()
-                        Dim msg1 As DialogResult = MessageBox.Show("Data Deleted Successfully...", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Data Deleted Successfully...", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
                         frm.Close()
                         Application.DoEvents()

@@ -1011,7 +1011,7 @@ Public Class frm_ACCADT
 
                             ' The dialog is modal, so the code below runs after signing finishes
                             ' or is dismissed.
-                            Dim responce As DialogResult = objsign.ShowDialog()
+                            objsign.ShowDialog()
 
                             If objsign.IsProcessdone Then
                                 If File.Exists(Savefile.FileName) Then

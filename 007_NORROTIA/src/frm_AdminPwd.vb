@@ -50,19 +50,19 @@ Public Class frm_AdminPwd
                             If Me.F_type = "Change_Pwd" Then
                                 Dim Frm_Changepassword As New Frm_Changepassword
                                 Me.Close()
-                                Dim a As DialogResult = Frm_Changepassword.ShowDialog
+                                Frm_Changepassword.ShowDialog
 
                             ElseIf Me.F_type = "Export_Pfx" Then
                                 Dim Frm_exportfile As New Frm_exportfile
                                 Frm_exportfile.sendoption(Me.Cert_Id, DP)
                                 Me.Close()
-                                Dim b As DialogResult = Frm_exportfile.ShowDialog
+                                Frm_exportfile.ShowDialog
                             ElseIf Me.F_type = "SyncTime" Then
                                 Dim frm As New Frm_UnisTime
                                 Me.Hide()
                                 Me.Close()
                                 Application.DoEvents()
-                                Dim h As DialogResult = frm.ShowDialog
+                                frm.ShowDialog
                             ElseIf Me.F_type = "Exit" Then
 
                                 Me.Close()

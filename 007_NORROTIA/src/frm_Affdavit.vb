@@ -429,7 +429,7 @@ Public Class frm_Affdavit
                     ' Unchecked means the user has not confirmed a date, so the date is treated as
                     ' missing even though the picker always holds a value.
                     If s_Dtpicker.Checked = False Then
-                        Dim myMessageBox1 As DialogResult = MessageBox.Show("Please select combo dated/कृपया दिनांकित चयन करें..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                        MessageBox.Show("Please select combo dated/कृपया दिनांकित चयन करें..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         qestioncheck = False
                         s_Dtpicker.Focus()
                         Exit Sub
@@ -778,7 +778,7 @@ Public Class frm_Affdavit
                             WebUtilCs.PdfConverter.ConvertWordToPdf(tempdocfile, tempdocfile1)
                             Dim objsignpdf1 As New WebUtilCs.SignPDFNew.frm_PdfSign
                             objsignpdf1.SendOption(tempdocfile1, savefile.FileName, 1)
-                            Dim res_asmresult As DialogResult = objsignpdf1.ShowDialog()
+                            objsignpdf1.ShowDialog()
                             ' The signed file is opened only when the dialog reports it finished
                             ' and the output file is present.
                             If objsignpdf1.IsProcessdone = True Then

@@ -142,7 +142,7 @@ Public Class frm_AuthorisedCapital
             End If
             If cmb_Typeofshares.SelectedIndex = 2 Then
                 If cmb_SubTypePreferenceShare.SelectedIndex = 0 Then
-                    Dim RetVal4 As DialogResult = MessageBox.Show("Please select Sub Type of Preference Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Please select Sub Type of Preference Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     cmb_SubTypePreferenceShare.Focus()
                     Exit Function
                 End If
@@ -159,19 +159,19 @@ Public Class frm_AuthorisedCapital
             ' The picker shows a check box. An unchecked box means no date has been chosen, even
             ' though Value still holds one.
             If Not dtp_MeetingDate.Checked Then
-                Dim RetVal5 As DialogResult = MessageBox.Show("Please select Meeting Date.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please select Meeting Date.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 dtp_MeetingDate.Focus()
                 Exit Function
             End If
             ' Only emptiness is checked here. Non-numeric text is later converted through Val, so
             ' "abc" saves as 0 and "1,000" as 1.
             If Len(Trim(txt_Noofshares.Text)) = 0 Then
-                Dim RetVal6 As DialogResult = MessageBox.Show("Please enter No. of Shares (Issued / Allotted / Paid-Up Share)", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter No. of Shares (Issued / Allotted / Paid-Up Share)", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txt_Noofshares.Focus()
                 Exit Function
             End If
             If Len(Trim(txt_NominalValue.Text)) = 0 Then
-                Dim RetVal7 As DialogResult = MessageBox.Show("Please enter Nominal Value Per Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter Nominal Value Per Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txt_NominalValue.Focus()
                 Exit Function
             End If
@@ -872,7 +872,7 @@ Public Class frm_AuthorisedCapital
             btn_IncreaseORDecrease.Enabled = True
 
         Else
-            Dim RetVal As DialogResult = MessageBox.Show("Please save the Authorise Capital !!", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Please save the Authorise Capital !!", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End If
     End Sub

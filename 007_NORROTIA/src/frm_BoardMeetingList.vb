@@ -179,7 +179,7 @@ Public Class frm_BoardMeetingList
             Else
                 ' On failure the message is the DatabaseError text of the exception object that
                 ' was passed to DeleteDb_Data.
-                Dim ds1 As DialogResult = MessageBox.Show(_wtelException.DatabaseError, p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(_wtelException.DatabaseError, p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             Dim dr As DialogResult = MessageBox.Show("กรุณาเลือกรายการที่ต้องการลบ", p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)

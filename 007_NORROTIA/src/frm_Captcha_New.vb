@@ -27,7 +27,7 @@ Public Class frm_Captcha_New
         ' Length is counted after trimming, so "  abc  " counts as 3 and is rejected, leaving
         ' CaptchaText empty.
         If Txt_Captch.Text.Trim.Length < 6 Then
-            Dim resu As DialogResult = MessageBox.Show("Enter the Captcha Text's", "Captcha Text's Required.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Enter the Captcha Text's", "Captcha Text's Required.", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Dim chk As Boolean = Txt_Captch.Focus()
         Else
             CaptchaText = Txt_Captch.Text.Trim

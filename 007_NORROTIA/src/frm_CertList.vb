@@ -625,7 +625,7 @@ Partial Public Class frm_CertList
                 ' checked.
                 Dim str23 As Integer = obj_token.insertCerttime(lstitem.SubItems(9).Text, uninstclockvalue, Me.wex)
             Next
-            Dim rs11 As DialogResult = MessageBox.Show("Certificate Succesfully Installed", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Certificate Succesfully Installed", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.LoadData()
             dummyvariable.glbuninst = 0
         Catch ex As Exception
@@ -652,7 +652,7 @@ Partial Public Class frm_CertList
                 Dim dirid As String = Me.list_pfx.SelectedItems(0).SubItems(11).Text
                 dummyvariable.glbfrmadmpwd = New frm_AdminPwd
                 dummyvariable.glbfrmadmpwd.SendOption(compid, dirid, "Delete")
-                Dim rs22 As DialogResult = dummyvariable.glbfrmadmpwd.ShowDialog
+                dummyvariable.glbfrmadmpwd.ShowDialog
                 Me.LoadData()
             End If
         Catch ex As Exception
@@ -856,7 +856,7 @@ Partial Public Class frm_CertList
             ' completes without error.
             If ex.Message <> Me.lastautoerror Then
                 Me.lastautoerror = ex.Message
-                Dim result3 As DialogResult = MessageBox.Show("Error -> " & ex.Message & ".", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Error -> " & ex.Message & ".", dummyvariable.glbmessageheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Try
         ds_certificatetime.Dispose()

@@ -100,7 +100,7 @@ Public Class frm_ChangeinAuthorisedCapital
                         ' Lets the wait window finish closing before the modal message box
                         ' appears.
                         System.Windows.Forms.Application.DoEvents()
-                        Dim results As DialogResult = MessageBox.Show(ApplicationMessages.WEBMES0005, MESG, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show(ApplicationMessages.WEBMES0005, MESG, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 
                     Else
@@ -129,7 +129,7 @@ Public Class frm_ChangeinAuthorisedCapital
             frm_ShareIncreaseDecrease = New frm_ShareIncreaseDecrease
             ' Item(0) is read here outside the Count check, so a selected row is a precondition.
             frm_ShareIncreaseDecrease.Sendoption(PARAM_EDIT, _Year, CInt(Val(Me.lst_SheareHistoryList.SelectedItems.Item(0).SubItems(0).Text)))
-            Dim reslt As DialogResult = frm_ShareIncreaseDecrease.ShowDialog()
+            frm_ShareIncreaseDecrease.ShowDialog()
 
             ' The refresh runs whatever the dialog returned, so a cancelled edit still reloads the
             ' data.

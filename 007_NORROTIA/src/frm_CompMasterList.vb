@@ -241,7 +241,7 @@ Public Class frm_CompMasterList
                If intchksn = 1 Then
                   Dim frmg As New frm_GetUNamePW
                   frmg.SendOption(selectedcompanyid)
-                  Dim dr As DialogResult = frmg.ShowDialog()
+                  frmg.ShowDialog()
                   If frmg.IsLogsuceeess = True Then
                   selectcompany(selectedcompanyid)
                   SaveIniFile()

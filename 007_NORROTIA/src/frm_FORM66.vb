@@ -627,13 +627,13 @@ Public Class frm_FORM66
                     Catch ex As Exception
                         ' Any failure in filling or opening ends here, with only the
                         ' message shown.
-                        Dim errorDlgRes As DialogResult = MessageBox.Show(ex.Message)
+                        MessageBox.Show(ex.Message)
                     End Try
                 End If
                 File.Delete(XmlPath)
             Else ' show demo form
                 Dim frmdemoform As New frm_demoform
-                Dim ddr As DialogResult = frmdemoform.ShowDialog
+                frmdemoform.ShowDialog
                 frmdemoform = Nothing
             End If
 

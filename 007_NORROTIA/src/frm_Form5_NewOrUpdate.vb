@@ -195,7 +195,7 @@ Public Class frm_Form5_NewOrUpdate
             mysplash.Dispose()
             Application.DoEvents()
         Else
-            Dim result As DialogResult = MessageBox.Show("من فضلك أختر التوزيعات ؟", mymsgheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("من فضلك أختر التوزيعات ؟", mymsgheader, MessageBoxButtons.OK, MessageBoxIcon.Error)
             mysplash.Dispose()
             Application.DoEvents()
             Me.Show()

@@ -146,7 +146,7 @@ Public Class frm_FormGNL2_NewOrUpdate
             xwait.Dispose()
             Application.DoEvents()
         Else
-            Dim Rpbox As DialogResult = MessageBox.Show("Selectionner une ligne de la liste SVP ! ", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Selectionner une ligne de la liste SVP ! ", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             'close wait window
             xwait.Dispose()
             Application.DoEvents()

@@ -373,7 +373,7 @@ Public Class frm_FormGNL3
 
             If (blnPrsntAddrsSame) Then
                 ' The Yes/No answer is not used; a failure here still blocks the save.
-                Dim dlRes As DialogResult = MessageBox.Show(A.k.sj(398906), A.dy.vvc, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
+                MessageBox.Show(A.k.sj(398906), A.dy.vvc, MessageBoxButtons.YesNo, MessageBoxIcon.Information)
                 Dim hj As Boolean
                 hj = Me.lvw_KMPCharged.Focus()
 

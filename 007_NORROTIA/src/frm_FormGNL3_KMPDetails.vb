@@ -584,7 +584,7 @@ Public Class frm_FormGNL3_KMPDetails
         fcb_ConsentFileupload = True
         frmDirectorMas = New Frm_DirectorMas
         frmDirectorMas.GNL3_SendOption(int_DIRECTORID, fcb_ConsentFileupload)
-        Dim objDg As DialogResult = frmDirectorMas.ShowDialog()
+        frmDirectorMas.ShowDialog()
         ' Runs whatever the dialog result was, so any changes saved in the master form appear here
         ' when Yes is selected.
         RefreshKMPDetail()

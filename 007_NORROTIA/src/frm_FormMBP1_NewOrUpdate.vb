@@ -161,7 +161,7 @@ Public Class frm_FormMBP1_NewOrUpdate
             System.Windows.Forms.Application.DoEvents()
 
         Else
-            Dim resultclose As DialogResult = MessageBox.Show("Bạn phải chọn một dòng!", msg_titles, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Bạn phải chọn một dòng!", msg_titles, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             waitobj.Dispose()
             System.Windows.Forms.Application.DoEvents()
@@ -250,7 +250,7 @@ Public Class frm_FormMBP1_NewOrUpdate
 
                             waitobj.Close()
                             System.Windows.Forms.Application.DoEvents()
-                            Dim result2 As DialogResult = MessageBox.Show("Đã xóa thành công !", msg_titles, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("Đã xóa thành công !", msg_titles, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             MessageBox.Show("Không xóa được. Có thể dòng này đã thực hiện theo dõi ngầm !", msg_titles, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 

@@ -446,7 +446,7 @@ Public Class frm_GenerateXML23ACANew
                     Dim ShowDescription As New frm_Descrpititon
                     ShowDescription.txt_FootNote.Text = webtelutility.ClsGen.Convert_e_object_to_string(gdv_23ACA.Rows(e.RowIndex).Cells(4).Value, W23ACBLL.DataBluePrint.convert_e_object_to_string)
                     ShowDescription.SendOption("556276")
-                    Dim DialogHelp As System.Windows.Forms.DialogResult = ShowDescription.ShowDialog()
+                    ShowDescription.ShowDialog()
                 End If
 
             End If

@@ -139,7 +139,7 @@ Public Class frm_GetUNamePW
             Dim C1 As Boolean = txt_Password.Focus()
         ElseIf cmb_Comany.SelectedIndex = JIndex.None Then
             blnretval = False
-            Dim result As DialogResult = MessageBox.Show("Please select the company", ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please select the company", ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cmb_Comany.SelectedIndex = JIndex.NotSet
             Dim C As Boolean = cmb_Comany.Focus()
         End If

@@ -1371,7 +1371,7 @@ Public Class frm_LedgerFolio
                         WebUtilCs.PdfConverter.ConvertWordToPdf(tempdocfile, strTempPdf)
                         frmSign = New WebUtilCs.SignPDFNew.frm_PdfSign
                         frmSign.SendOption(strTempPdf, savedlg.FileName, 0)
-                        Dim dlgResult As DialogResult = frmSign.ShowDialog
+                        frmSign.ShowDialog
                         ' The file is opened only when the signing window reports it finished and
                         ' the output exists, so cancelling leaves nothing to open.
                         If frmSign.IsProcessdone Then

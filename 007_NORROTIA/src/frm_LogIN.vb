@@ -143,7 +143,7 @@ Public Class frm_LogIN
                 txt_Password.Text = ""
                 Dim d As Boolean = txt_UserName.Focus()
                 Me.Cursor = Cursors.WaitCursor
-                Dim gj As DialogResult = MessageBox.Show("Invalid User Name or Password", RL_msgBox_Cation, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Invalid User Name or Password", RL_msgBox_Cation, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 Me.Close()
             End If
@@ -338,7 +338,7 @@ Public Class frm_LogIN
         Me.Hide()
         CompanyCreateFlg = New Frm_CompanyMas
         CompanyCreateFlg.SendOption(1, False)
-        Dim dd As System.Windows.Forms.DialogResult = CompanyCreateFlg.ShowDialog()
+        CompanyCreateFlg.ShowDialog()
         CompanyCreateFlg = Nothing
         Me.Visible = True
         lodeData()

@@ -86,7 +86,7 @@ Public Class frm_NewOrUpdate
             _frm_wait.Dispose()
             Application.DoEvents()
         Else
-            Dim _rtn As DialogResult = MessageBox.Show("CHƯA CHỌN ROW CẦN UPDATE CHẾ ĐỘ KẾ TOÁN.", _frmcaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("CHƯA CHỌN ROW CẦN UPDATE CHẾ ĐỘ KẾ TOÁN.", _frmcaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
             _frm_wait.Dispose()
             Application.DoEvents()
             Me.Show()

@@ -81,7 +81,7 @@ Public Class frm_OpenDialog
             If result <> 0 Then
                 MessageBox.Show("Error occured while importing the certificate", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                Dim ans As DialogResult = MessageBox.Show("Certificate imported successfully", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Certificate imported successfully", "Import", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
             End If
         Catch ex As Exception

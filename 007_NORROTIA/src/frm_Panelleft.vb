@@ -583,7 +583,7 @@ Public Class frm_Panelleft
                             oBll.Data_NodeTagData.TempNodeDataId = CurrnetTempNodeMap.NodeId
                             oBll.AddNodeTagData()
                             If oBll.InsertNodeTagData(errobj) Then
-                                Dim Result1 As DialogResult = System.Windows.Forms.MessageBox.Show("Data Saved", NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                System.Windows.Forms.MessageBox.Show("Data Saved", NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
                                 Dim dialog As DialogResult = System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If

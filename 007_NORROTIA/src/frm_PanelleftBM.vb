@@ -1237,7 +1237,7 @@ Public Class frm_PanelleftBM
                     Dim fomr As New frm_SelectResolution
                     fomr.msglbl = False
                     fomr.SendOption()
-                    Dim msg As DialogResult = fomr.ShowDialog()
+                    fomr.ShowDialog()
                     If fomr.msglbl = True Then
                         loadtreeobjError = BrasatiaException.BrasatiaException.getNewObject()
                         ws_bll = New WordUtility_BLL
@@ -1404,7 +1404,7 @@ Public Class frm_PanelleftBM
                         Else
                             draggedParent.Nodes.Insert(draggedIndex, draggedNode)
                         End If
-                        Dim reloff As DialogResult = MessageBox.Show(loadtreeobjError.DatabaseError, MsgboxTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+                        MessageBox.Show(loadtreeobjError.DatabaseError, MsgboxTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                     End If
 
 
@@ -1636,7 +1636,7 @@ Public Class frm_PanelleftBM
 
                             Dim pdfm As New SignPDFNew.frm_PdfSign
                             pdfm.SendOption(pdfdoc, fileDialog.FileName, 0)
-                            Dim obj_result As DialogResult = pdfm.ShowDialog
+                            pdfm.ShowDialog
                             If pdfm.IsProcessdone = True Then
                                 If System.IO.File.Exists(fileDialog.FileName) Then
                                     System.Diagnostics.Process.Start(fileDialog.FileName)

@@ -821,7 +821,7 @@ EndPreview:
                     ' frm_SelectResolution leaves in IsSelected.
                     frm.IsSelected = True
                     frm.SendOption()
-                    Dim ds As DialogResult = frm.ShowDialog()
+                    frm.ShowDialog()
                     If frm.IsSelected = True Then
                         oExp = BrasatiaException.BrasatiaException.getNewObject
                         oWord_BLL = New WordUtility_BLL
@@ -889,7 +889,7 @@ EndPreview:
                         LoadTree()
                         trv_temp.SelectedNode = trv_temp.Nodes(0)
                     Else
-                        Dim dlgd As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End If
 
                 End If
@@ -1181,7 +1181,7 @@ EndPreview:
 
                             Dim wfrmpdf As New WebUtilCs.SignPDFNew.frm_PdfSign
                             wfrmpdf.SendOption(AppPath, savefiledialog1.FileName)
-                            Dim dlg1 As DialogResult = wfrmpdf.ShowDialog
+                            wfrmpdf.ShowDialog
 
                             If wfrmpdf.IsProcessdone = True Then
                                 If System.IO.File.Exists(savefiledialog1.FileName) Then

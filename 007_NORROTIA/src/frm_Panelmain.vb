@@ -1543,7 +1543,7 @@ Public Class frm_Panelmain
                 ' The form is shown only when at least one control was added. With only
                 ' ControlType 1 bookmarks, the table returns without any dialog.
                 If stlclt > 0 Then
-                    Dim activateForm As DialogResult = mFrm.ShowDialog()
+                    mFrm.ShowDialog()
                     ' On save, the values the form collected in dctTextList are merged in without
                     ' overwriting keys already filled from ControlType 1.
                     If mFrm.blnSave Then

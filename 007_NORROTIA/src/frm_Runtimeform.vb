@@ -141,7 +141,7 @@ Public Class frm_Runtimeform
                     ' trimmed.
                     If txt.Text.Trim.Length = 0 Then
 
-                        Dim dr As DialogResult = MessageBox.Show("Fill-Up Text", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Fill-Up Text", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.is_save = False
                         txt.Focus()
                         Exit Sub

@@ -29,7 +29,7 @@ Public Class frm_SelectFyear
                 Call modPublic.FillMaincombo(CInt(cmb_fyear.Items.Item(cmb_fyear.SelectedIndex).Key.Value.ToString))
                 Me.Close()
             Else
-                Dim res As DialogResult = MessageBox.Show("Please Select Financial Year.", frm_main.DefaultMessageboxcaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("Please Select Financial Year.", frm_main.DefaultMessageboxcaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.Message, frm_main.DefaultMessageboxcaption), MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -286,7 +286,7 @@ Partial Public Class frm_ShareIncreaseDecrease
             ' DoEvents lets the screen repaint after the wait form closes and before the modal
             ' message box blocks.
             Application.DoEvents()
-            Dim opt As DialogResult = MessageBox.Show(Declaration.SaveMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconInformation)
+            MessageBox.Show(Declaration.SaveMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconInformation)
 
             btn_save.Text = Declaration.InsertButtonText
         Else

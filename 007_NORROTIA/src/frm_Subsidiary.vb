@@ -364,7 +364,7 @@ Public Class frm_Subsidiary
                 End If
             End If
         Else
-            Dim sder As DialogResult = MessageBox.Show("Please select record or check if record is empty...", MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please select record or check if record is empty...", MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
     End Sub

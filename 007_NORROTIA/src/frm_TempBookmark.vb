@@ -325,7 +325,7 @@ Public Class frm_TempBookmark
                 If objWordBLL.InsertResolutionMas(objwordexception) <> 0 Then
                     Dim result As DialogResult = MessageBox.Show("Congratulations, resolution master updated successfully.", W23ACCommonConst.MessageHeading, W23ACCommonConst.OkbuttonMessage, W23ACCommonConst.InformationMessage)
                 Else
-                    Dim resultx As DialogResult = MessageBox.Show(objwordexception.DatabaseError, W23ACCommonConst.MessageHeading, W23ACCommonConst.OkbuttonMessage, W23ACCommonConst.ErrorMessage)
+                    MessageBox.Show(objwordexception.DatabaseError, W23ACCommonConst.MessageHeading, W23ACCommonConst.OkbuttonMessage, W23ACCommonConst.ErrorMessage)
                 End If
                 ' Both temporary files are removed whether or not the save succeeded. Delete
                 ' errors are ignored.

@@ -122,7 +122,7 @@ Public Class frm_ViewSummary
             Else
                 sfd.FileName = frm_Sch_Name & AY_PeriodCy & ".pdf"
             End If
-            Dim DR_Result As DialogResult = MessageBox.Show("Check the Print Template Settings before generating the PDF", MtitleXbrl, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Check the Print Template Settings before generating the PDF", MtitleXbrl, MessageBoxButtons.OK, MessageBoxIcon.Information)
             If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then 'open as
                 Try
                     ' The form closes and the PDF opens in its associated viewer only if filling

@@ -985,7 +985,7 @@ Public Class frm_constentdir12
 
                         Dim frmsign As New WebUtilCs.SignPDFNew.frm_PdfSign
                         frmsign.SendOption(strSignedfilname, SMword.FileName, 0)
-                        Dim d1 As DialogResult = frmsign.ShowDialog
+                        frmsign.ShowDialog
                         ' The result is opened only if the signing form reports success and the
                         ' target file exists.
                         If frmsign.IsProcessdone Then

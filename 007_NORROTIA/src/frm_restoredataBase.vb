@@ -398,7 +398,7 @@ Public Class frm_restoredataBase
             Clear_data()
             LoadCompany()
 
-            Dim DlgDone As DialogResult = MessageBox.Show("Data restore Setup. ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Data restore Setup. ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         End If
     End Function

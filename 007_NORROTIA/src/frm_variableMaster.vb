@@ -203,7 +203,7 @@ Public Class frm_variableMaster
         Else
             mfrmwait.Close()
             Application.DoEvents()
-            Dim mResult As DialogResult = MessageBox.Show(mobjerr.DatabaseError, MAIN_TITEL, MessageBoxButtons.OKCancel, MessageBoxIcon.Stop)
+            MessageBox.Show(mobjerr.DatabaseError, MAIN_TITEL, MessageBoxButtons.OKCancel, MessageBoxIcon.Stop)
         End If
 
         ' Both branches close the wait form before their message box, and the form is disposed

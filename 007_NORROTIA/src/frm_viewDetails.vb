@@ -235,7 +235,7 @@ ByVal CYearNoteId As Integer, ByVal PrevYearNoteId As Integer, ByVal prvYearIndi
             Else
                 ' On failure the form stays open and the deleted-ID arrays keep their entries, so
                 ' pressing save again queues them again.
-                Dim tmpDlg As DialogResult = MessageBox.Show(WEX.DatabaseError, W23ACFix.Common.cMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(WEX.DatabaseError, W23ACFix.Common.cMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             ' With no tag changes, the footnote button still saves the footnotes; the plain save
