@@ -80,8 +80,7 @@ Public Class Form8_BLL
                 objDALC = New GetRemotClassObject
                 ' webexception is passed ByRef straight through, so whatever the remote call sets
                 ' in it reaches the caller.
-                Dim _Count As Integer = objDALC.Form8_Insert(obj_Form8List, obj_Form8_2List, obj_Tbl_RankList, obj_Tbl_docCompanyList, CompId, webexception)
-                Return _Count
+                Return objDALC.Form8_Insert(obj_Form8List, obj_Form8_2List, obj_Tbl_RankList, obj_Tbl_docCompanyList, CompId, webexception)
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
                 If varRslt = DialogResult.Abort Then

@@ -74,8 +74,7 @@ Public Class Form_DPT3_BLL
                 objDALC = New GetRemotClassObject
                 ' The master list goes first, ahead of the form and deposit lists, and
                 ' webexception is passed ByRef so the caller sees what the remote call sets.
-                Dim _Count As Integer = objDALC.Form_DPT3_Insert(objListMasterFrm_DPT3, objListForm_DPT3, objDepositAmountListFrm_DPT3, CompId, webexception)
-                Return _Count
+                Return objDALC.Form_DPT3_Insert(objListMasterFrm_DPT3, objListForm_DPT3, objDepositAmountListFrm_DPT3, CompId, webexception)
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
                 If varRslt = DialogResult.Abort Then
@@ -255,8 +254,7 @@ Public Class Form_DPT3_BLL
         Do
             Try
                 objDALC = New GetRemotClassObject
-                Dim isDeleted As Boolean = objDALC.FormDPT3_DALC_DeleteRec(id, CompID, webexception)
-                Return isDeleted
+                Return objDALC.FormDPT3_DALC_DeleteRec(id, CompID, webexception)
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
                 If varRslt = DialogResult.Abort Then

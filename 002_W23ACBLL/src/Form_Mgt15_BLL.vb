@@ -46,8 +46,7 @@ Public Class Form_MGT15_BLL
                 objDALC = New GetRemotClassObject
                 ' webexception is passed ByRef, so the caller receives whatever the remote call
                 ' sets.
-                Dim _Count As Integer = objDALC.Form_MGT_15_Insert(objListForm_MGT15, CompId, webexception)
-                Return _Count
+                Return objDALC.Form_MGT_15_Insert(objListForm_MGT15, CompId, webexception)
             Catch AS_Ex As SocketException
                 varRslt = ShowMessageSrvConn()
                 If varRslt = DialogResult.Abort Then

@@ -18,8 +18,7 @@ Public Class bll_RemoteFunction : Inherits bll_UtilFunction
         Do
             Try
                 _objRemote = New GetRemotClassObject
-                Dim ret As T = work(_objRemote)
-                Return ret
+                Return work(_objRemote)
             Catch errSC As System.Net.Sockets.SocketException
                 _DlgResult = ShowMessageSrvConn()
                 If _DlgResult <> DialogResult.Retry Then
