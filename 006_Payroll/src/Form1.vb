@@ -149,7 +149,7 @@ Public Class Form1
         For Each ent In WebFile
 
             Dim S As Stream = WebFile.GetInputStream(ent)
-            Dim F As FileStream = File.Create(InstallDir & "\" & ent.Name().ToString())
+            Dim F As FileStream = File.Create(InstallDir & "\" & ent.Name)
 
             Dim rc As Integer
             Do

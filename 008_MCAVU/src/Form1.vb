@@ -170,7 +170,7 @@ Public Class Form1
 
             Dim isInside As Boolean = False
             Dim targetPath As String = Nothing
-            targetPath = Path.GetFullPath(Path.Combine(baseDir, item.Name.ToString))
+            targetPath = Path.GetFullPath(Path.Combine(baseDir, item.Name))
             isInside = targetPath IsNot Nothing AndAlso targetPath.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase)
 
             If isInside Then
