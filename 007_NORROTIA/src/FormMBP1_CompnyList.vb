@@ -120,7 +120,7 @@ Public Class FormMBP1_CompnyList
 
                 strms = strms & "หรือไม่"
                 'แสดงข้อความในหน้าจอ และแสดงตัวเลือกของ MessageBox (Yes ,No)
-                If MessageBox.Show(strms, "ข้อความจากระบบ", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = 7 Then
+                If MessageBox.Show(strms, "ข้อความจากระบบ", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = DialogResult.No Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -208,7 +208,7 @@ Public Class FormMBP1_CompnyList
 
             strms = strms & "หรือไม่"
             'แสดงข้อความในหน้าจอ และแสดงตัวเลือกของ MessageBox (Yes ,No)
-            If MessageBox.Show(strms, "ข้อความจากระบบ", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = 7 Then
+            If MessageBox.Show(strms, "ข้อความจากระบบ", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = DialogResult.No Then
                 frm_wait.Close()
                 Application.DoEvents()
                 frm_wait.Dispose()

@@ -116,7 +116,7 @@ Public Class frm_NewOrUpdate
                 Dim _Id As Integer = CInt(lvw_Form17_2_Data.SelectedItems(0).SubItems(3).Text)
                 If _Id > 0 Then
                     ' 1 is DialogResult.OK, and Button2 makes Cancel the default answer.
-                    If MessageBox.Show("XÓA CHẾ ĐỘ KẾ TOÁN HIỆN TẠI.", _frmcaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Error, Windows.Forms.MessageBoxDefaultButton.Button2) = 1 Then
+                    If MessageBox.Show("XÓA CHẾ ĐỘ KẾ TOÁN HIỆN TẠI.", _frmcaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Error, Windows.Forms.MessageBoxDefaultButton.Button2) = DialogResult.OK Then
                         _frm_wait = New frm_wait
                         _frm_wait.Show()
                         Application.DoEvents()
