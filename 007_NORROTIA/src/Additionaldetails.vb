@@ -63,7 +63,7 @@ Public Class Additionaldetails
    Private Sub Additionaldetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
       ' 27 is the Escape key code; the form sees it while a grid has focus because KeyPreview is
       ' set in the designer.
-      If e.KeyCode = 27 Then
+      If e.KeyCode = Keys.Escape Then
          Me.Close()
       End If
    End Sub

@@ -68,7 +68,7 @@ Public Class Deed
     End Sub
     Private Sub lvw_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_list.KeyDown
         ' Key code 13 is Enter. The steps below are the same as the double-click handler above.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If lvw_list.SelectedItems.Count > 0 Then
                 For Each Items As ListViewItem In lvw_list.SelectedItems
                     For counter As Integer = 0 To groupArray.Count - 1

@@ -698,7 +698,7 @@ Public Class FormSHEX_10
 
     Private Sub FormSHEX_10_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Key code 27 is Escape.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

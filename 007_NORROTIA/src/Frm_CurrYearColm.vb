@@ -62,7 +62,7 @@ Public Class Frm_CurrYearColm
     Private Sub Frm_CurrYearColm_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Key code 27 is Escape, and KeyPreview on the form lets this run even while the text box
         ' has focus.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 

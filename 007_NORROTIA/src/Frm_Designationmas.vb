@@ -180,7 +180,7 @@ Public Class Frm_Designationmas
     ''' has focus.
     ''' </summary>
     Private Sub Frm_Designationmas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
@@ -247,9 +247,9 @@ Public Class Frm_Designationmas
     Private Sub lst_designation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lst_designation.KeyDown
         ' Alt+E (key code 69) deletes the selected row. Enter (13) loads it for editing, just as a
         ' double-click does.
-        If e.Alt And e.KeyCode = 69 Then
+        If e.Alt And e.KeyCode = Keys.E Then
             DeleteDesignation()
-        ElseIf e.KeyCode = 13 Then
+        ElseIf e.KeyCode = Keys.Enter Then
             DblclickonlistView()
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class Frm_Stock_Split
         Me.Close()
     End Sub
     Private Sub Stock_Split(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

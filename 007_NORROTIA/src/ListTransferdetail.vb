@@ -134,7 +134,7 @@ Public Class ListTransferdetail
         ' "A" (65) or "5" (53) show the dropdown.
         If e.KeyValue < 95 And e.KeyValue > 40 Or e.KeyValue = 8 Then
             lst_director.Visible = True
-        ElseIf e.KeyCode = 38 Then
+        ElseIf e.KeyCode = Keys.Up Then
             If lst_director.SelectedItems.Count > 0 Then
                 Call DisplayList(lst_director.SelectedItems(0))
             Else
@@ -291,7 +291,7 @@ Public Class ListTransferdetail
     ''' it the same way as a double-click or Update.
     ''' </summary>
     Private Sub btn_update_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles listShareApplicationMaster.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Call editTransfer()
         End If
     End Sub

@@ -184,7 +184,7 @@ Public Class frm_AccountType
     Private Sub frm_AccountType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' 27 is the Escape key code. The designer sets KeyPreview, so the form sees the key even
         ' when a child control has focus.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -198,7 +198,7 @@ Public Class frm_AdminPwd
     End Sub
 
     Private Sub frm_AdminPwd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

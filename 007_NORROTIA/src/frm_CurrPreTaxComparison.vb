@@ -387,7 +387,7 @@ Public Class frm_CurrPreTaxComparison
     Private Sub frm_CurrPreTaxComparison_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Key code 27 is Escape. KeyPreview set in the designer lets the form see it even while
         ' the grid has focus.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

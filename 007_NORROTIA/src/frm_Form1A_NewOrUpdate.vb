@@ -79,11 +79,11 @@ Public Class frm_Form1A_NewOrUpdate
     End Sub
 
     Private Sub lvw_Form1A_2_Data_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_Form1A_2_Data.KeyDown
-        If e.KeyCode = 13 Then  'Enter key
+        If e.KeyCode = Keys.Enter Then  'Enter key
             Open_Data_In_New()
         End If
-        If e.KeyCode = 46 Then 'Delete key
-            If e.KeyCode = 46 Then 'Delete key
+        If e.KeyCode = Keys.Delete Then 'Delete key
+            If e.KeyCode = Keys.Delete Then 'Delete key
                 If Me.lvw_Form1A_2_Data.SelectedItems.Count > 0 Then
                     ' Non-numeric text gives an id of 0, which skips the deletion below even after
                     ' the user answers Yes.
@@ -111,7 +111,7 @@ Public Class frm_Form1A_NewOrUpdate
                 End If
             End If
         End If
-        If e.KeyCode = 113 Then 'F2 key
+        If e.KeyCode = Keys.F2 Then 'F2 key
             frmWait = New frm_wait
             frmWait.Show()
             Application.DoEvents()
@@ -129,7 +129,7 @@ Public Class frm_Form1A_NewOrUpdate
     Private Sub frm_Form1A_NewOrUpdate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' This works even while the list has focus because KeyPreview is set, so the form receives
         ' key presses first.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 

@@ -109,7 +109,7 @@ Public Class frm_NewOrUpdate
     End Sub
     Private Sub lvw_Form17_2_Data_KeyDown(sender As Object, e As KeyEventArgs) Handles lvw_Form17_2_Data.KeyDown
         '' delete,HOME,INSERT,UPDATE
-        If e.KeyCode = 46 Then
+        If e.KeyCode = Keys.Delete Then
             If lvw_Form17_2_Data.SelectedItems.Count > 0 Then
                 ' CInt throws on non-numeric text, unlike Val in _UpdateData, and an id of 0 or
                 ' less skips the delete.
@@ -138,17 +138,17 @@ Public Class frm_NewOrUpdate
                     End If
                 End If
             End If
-        ElseIf (e.KeyCode = 36) Then
+        ElseIf (e.KeyCode = Keys.Home) Then
             ' Home opens a blank entry form.
             Call _NewData()
-        ElseIf (e.KeyCode = 45) Then
+        ElseIf (e.KeyCode = Keys.Insert) Then
             ' Insert edits the selected row.
             Call _UpdateData()
         End If
     End Sub
     Private Sub frm_NewOrUpdate_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         ' 27 is Escape, and KeyPreview lets the form see it before the focused control does.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

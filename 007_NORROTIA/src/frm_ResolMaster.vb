@@ -244,7 +244,7 @@ Public Class frm_ResolMaster
     End Sub
 
     Private Sub txt_restype_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_restype.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             SearchListCondition()
         End If
     End Sub
@@ -295,7 +295,7 @@ Public Class frm_ResolMaster
     End Sub
 
     Private Sub lvw_ResMaster_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_ResMaster.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             EditResolution()
         End If
     End Sub
@@ -345,7 +345,7 @@ Public Class frm_ResolMaster
     ''' non-blank text it runs the substring search; blank text does nothing.
     ''' </summary>
     Private Sub txt_Name_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Name.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If Not chk_advancesearch.Checked Then
                 Retitle()
             ElseIf txt_Name.Text.Trim.Length > 0 Then
@@ -473,7 +473,7 @@ Public Class frm_ResolMaster
         If Not chk_advancesearch.Checked Then
             Dim search As New SearchListview
             search.Search(lvw_ResMaster, txt_Name.Text, 0)
-            If e.KeyCode = 40 Then
+            If e.KeyCode = Keys.Down Then
                 lvw_ResMaster.Focus()
             End If
         End If
@@ -483,7 +483,7 @@ Public Class frm_ResolMaster
     ''' KeyPreview is on, so Escape (27) closes the form from any control.
     ''' </summary>
     Private Sub frm_ResolMaster_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
@@ -609,7 +609,7 @@ Public Class frm_ResolMaster
     End Sub
 
     Private Sub lvw_advcheck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvw_advcheck.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             SearchAdvancedlist()
         End If
     End Sub

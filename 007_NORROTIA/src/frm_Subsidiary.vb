@@ -283,7 +283,7 @@ Public Class frm_Subsidiary
     Private Sub frm_Subsidiary_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Key code 27 is Escape; KeyPreview is on in the designer, so the form receives it before
         ' the focused control.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

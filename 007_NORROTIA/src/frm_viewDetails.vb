@@ -437,7 +437,7 @@ ByVal CYearNoteId As Integer, ByVal PrevYearNoteId As Integer, ByVal prvYearIndi
     Private Sub frm_ViewDetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Escape (key code 27) closes the dialog even while the grid has
         ' focus.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
