@@ -32,7 +32,7 @@ Public Class RegisterMBP_3
     ''' <summary>
     ''' A new frm_wait is created, shown, closed and disposed around each load, save and delete.
     ''' </summary>
-    Dim R2 As frm_wait
+    Dim waitForm As frm_wait
     ''' <summary>
     ''' Receives the positive value returned by a successful MBP_3_BLL.Insert.
     ''' </summary>
@@ -64,14 +64,14 @@ Public Class RegisterMBP_3
     ''' before CreateTreeData because the latter reads the dataset the former fills.
     ''' </summary>
     Private Sub ShowData()
-        R2 = New frm_wait
-        R2.Show()
+        waitForm = New frm_wait
+        waitForm.Show()
         Application.DoEvents()
         FillTable()
         CreateTreeData()
-        R2.Close()
+        waitForm.Close()
         Application.DoEvents()
-        R2.Dispose()
+        waitForm.Dispose()
         Application.DoEvents()
     End Sub
     ''' <summary>
@@ -169,8 +169,8 @@ Public Class RegisterMBP_3
     ''' is the batch persisted; Me.Refresh lets the wait form paint before the work starts.
     ''' </summary>
     Private Sub butSave()
-        R2 = New frm_wait
-        R2.Show()
+        waitForm = New frm_wait
+        waitForm.Show()
         Me.Refresh()
         mySplashBrasatiaException = BrasatiaException.BrasatiaException.getNewObject
         _RegisterMBP_2 = New W23ACBLL.MBP_3_BLL
@@ -184,16 +184,16 @@ Public Class RegisterMBP_3
             ' Nothing when the later assignment runs.
             FillTable()
             CreateTreeData()
-            R2.Close()
+            waitForm.Close()
             Application.DoEvents()
             Dim myResult As DialogResult = MessageBox.Show(ClsMain.ThseveDta_is_compl, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            R2.Close()
+            waitForm.Close()
             Application.DoEvents()
             MessageBox.Show(mySplashBrasatiaException.DatabaseError, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
         _RegisterMBP_2 = Nothing
-        R2.Dispose()
+        waitForm.Dispose()
         Me.Refresh()
     End Sub
     ''' <summary>
@@ -515,8 +515,8 @@ Public Class RegisterMBP_3
                 Dim myId As Integer = CInt(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(dvCount).Cells(0).Value, "Double"))
 
                 If myId > 0 Then
-                    R2 = New frm_wait
-                    R2.Show()
+                    waitForm = New frm_wait
+                    waitForm.Show()
                     Application.DoEvents()
                     _RegisterMBP_2 = New W23ACBLL.MBP_3_BLL
                     mySplashBrasatiaException = BrasatiaException.BrasatiaException.getNewObject
@@ -524,22 +524,22 @@ Public Class RegisterMBP_3
                     If _RegisterMBP_2.DeleteRec(myId, ClsMain.user_id, mySplashBrasatiaException) = True Then
                         FillTable()
                         CreateTreeData()
-                        R2.Close()
+                        waitForm.Close()
                         Application.DoEvents()
                         Dim myResult As DialogResult = MessageBox.Show(ClsMain.MsganyRecordisdeleted, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        R2.Close()
+                        waitForm.Close()
                         Application.DoEvents()
                         MessageBox.Show(ClsMain.AkhtaEmsh, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             Catch ex As Exception
-                If R2 IsNot Nothing AndAlso Not R2.IsDisposed Then
-                    R2.Close()
+                If waitForm IsNot Nothing AndAlso Not waitForm.IsDisposed Then
+                    waitForm.Close()
                 End If
                 MessageBox.Show(ClsMain.AkhtaEmsh, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
-            R2.Dispose()
+            waitForm.Dispose()
             Application.DoEvents()
         End If
     End Sub
