@@ -292,16 +292,16 @@ Public Class FrmDirectorList
                 End If
 
                 If CheckMSG = True Then
-                    Dim R2 As System.Windows.Forms.DialogResult = MessageBox.Show("Director record(s) saved successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Director record(s) saved successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Dim R2 As System.Windows.Forms.DialogResult = MessageBox.Show("Record Inserted Successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Record Inserted Successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 objfrm_wait.Close()
-                Dim R2 As System.Windows.Forms.DialogResult = MessageBox.Show(MyException.DatabaseError, strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(MyException.DatabaseError, strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
-            Dim R2 As System.Windows.Forms.DialogResult = MessageBox.Show("Director record(s) saved successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Director record(s) saved successfully.", strMsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         objfrm_wait.Dispose()
         System.Windows.Forms.Application.DoEvents()
