@@ -105,7 +105,7 @@ Public Class CHG_7_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 msgResult = Windows.Forms.DialogResult.No
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -136,7 +136,7 @@ Public Class CHG_7_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                Me.ShowMessageError(ex, "DeleteErrMsg")
                 msgResult = Windows.Forms.DialogResult.No
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -165,7 +165,7 @@ Public Class CHG_7_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                Me.ShowMessageError(ex, "DeleteErrMsg")
                 msgResult = Windows.Forms.DialogResult.No
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -195,7 +195,7 @@ Public Class CHG_7_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 msgResult = Windows.Forms.DialogResult.No
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()

@@ -77,7 +77,7 @@ Public Class Certificate_Master_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                Me.ShowMessageError(ex, "SaveErrMsg")
                 Exit Do
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -126,7 +126,7 @@ Public Class Certificate_Master_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                Me.ShowMessageError(ex, "SaveErrMsg")
                 Exit Do
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -163,7 +163,7 @@ Public Class Certificate_Master_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 Exit Do
             Finally
                 If objDalc IsNot Nothing Then objDalc.Dispose()
@@ -195,7 +195,7 @@ Public Class Certificate_Master_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 Exit Do
             Finally
                 If objDalc IsNot Nothing Then objDalc.Dispose()
@@ -225,7 +225,7 @@ Public Class Certificate_Master_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                Me.ShowMessageError(ex, "DeleteErrMsg")
                 Exit Do
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()

@@ -89,7 +89,7 @@ Public Class Commitee_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "SaveErrMsg")
+                Me.ShowMessageError(ex, "SaveErrMsg")
                 msgResult = Windows.Forms.DialogResult.None
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -201,7 +201,7 @@ Public Class Commitee_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 msgResult = Windows.Forms.DialogResult.None
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -263,7 +263,7 @@ Public Class Commitee_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "RecRetveMsg")
+                Me.ShowMessageError(ex, "RecRetveMsg")
                 msgResult = Windows.Forms.DialogResult.None
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()
@@ -295,7 +295,7 @@ Public Class Commitee_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim msg As DialogResult = Me.ShowMessageError(ex, "DeleteErrMsg")
+                Me.ShowMessageError(ex, "DeleteErrMsg")
                 msgResult = Windows.Forms.DialogResult.None
             Finally
                 If getObjectDalc IsNot Nothing Then getObjectDalc.Dispose()

@@ -161,7 +161,7 @@ Public Class Form2_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim retval2 As DialogResult = Me.ShowMessageError(ex, "Form2_Get_Data")
+                Me.ShowMessageError(ex, "Form2_Get_Data")
             End Try
         Loop While imsgresult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -195,7 +195,7 @@ Public Class Form2_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim retval2 As DialogResult = Me.ShowMessageError(ex, "Get_IC1_FORM")
+                Me.ShowMessageError(ex, "Get_IC1_FORM")
             End Try
         Loop Until imsgresult <> Windows.Forms.DialogResult.Retry
         Return ds
@@ -229,7 +229,7 @@ Public Class Form2_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim retval2 As DialogResult = ShowMessageError(ex, "Get_Data_Form2_Cash")
+                ShowMessageError(ex, "Get_Data_Form2_Cash")
             End Try
         Loop While imsgresult = Windows.Forms.DialogResult.Retry
         Return ds
@@ -297,7 +297,7 @@ Public Class Form2_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim retval2 As DialogResult = Me.ShowMessageError(ex, "Get_Data_FormPAS3_Gen")
+                Me.ShowMessageError(ex, "Get_Data_FormPAS3_Gen")
             End Try
         Loop While imsgresult = Windows.Forms.DialogResult.Retry
         Return ds

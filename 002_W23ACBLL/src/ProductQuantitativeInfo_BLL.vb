@@ -75,7 +75,7 @@ Public Class ProductQuantitativeInfo_BLL
             Catch ex As Exception
                 ' The error dialog's answer is stored locally and never read; the shared field
                 ' is set to None so the loop ends.
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                ShowMessageError(ex, cCannotInsert)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
@@ -108,7 +108,7 @@ Public Class ProductQuantitativeInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                ShowMessageError(ex, cCannotGetData)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If obj IsNot Nothing Then obj.Dispose()
@@ -136,7 +136,7 @@ Public Class ProductQuantitativeInfo_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error While Inserting Reconcillation Of Indirect Tax")
+                ShowMessageError(ex, "Error While Inserting Reconcillation Of Indirect Tax")
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()

@@ -51,7 +51,7 @@ Public Class ProductRatioAnalysis_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                ShowMessageError(ex, cCannotInsert)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
@@ -82,7 +82,7 @@ Public Class ProductRatioAnalysis_BLL
                 End If
             Catch ex As Exception
                 ' The error dialog's answer stays in this local and does not feed the loop test.
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                ShowMessageError(ex, cCannotGetData)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If obj IsNot Nothing Then obj.Dispose()

@@ -53,7 +53,7 @@ Public Class Reg_MBP_BLL
                 End If
             Catch ex As Exception
                 ' The error dialog's answer is kept in a local and not used.
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotInsert)
+                ShowMessageError(ex, cCannotInsert)
                 DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If objGetRemotClassObject IsNot Nothing Then objGetRemotClassObject.Dispose()
@@ -84,7 +84,7 @@ Public Class Reg_MBP_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotGetData)
+                ShowMessageError(ex, cCannotGetData)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
@@ -115,7 +115,7 @@ Public Class Reg_MBP_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim dr As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error while checking Reg_MBP Record exist")
+                ShowMessageError(ex, "Error while checking Reg_MBP Record exist")
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
@@ -145,7 +145,7 @@ Public Class Reg_MBP_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim ds As System.Windows.Forms.DialogResult = ShowMessageError(ex, cCannotDelete)
+                ShowMessageError(ex, cCannotDelete)
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
@@ -177,7 +177,7 @@ Public Class Reg_MBP_BLL
                     End If
                 End If
             Catch ex As Exception
-                Dim ds As System.Windows.Forms.DialogResult = ShowMessageError(ex, "Error While Deleting Form Mbp")
+                ShowMessageError(ex, "Error While Deleting Form Mbp")
                 Me.DialogResult = System.Windows.Forms.DialogResult.None
             Finally
                 If Me.objGetRemotClassObject IsNot Nothing Then Me.objGetRemotClassObject.Dispose()
