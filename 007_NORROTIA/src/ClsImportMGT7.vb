@@ -283,7 +283,7 @@ Public Class ClsImportMGT7
                         If MessageBox.Show("Company not found.Do you want import company in registration masters.", dy.vvc, MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                             Dim importForm As New Frm_ImportExitMGT_7
                             importForm.SendOption("Import Data Gen", companyId, dy.vxg, XmlPath)
-                            Dim res As DialogResult = importForm.ShowDialog
+                            importForm.ShowDialog
                             importForm = Nothing
                         End If
                     End If
@@ -385,12 +385,12 @@ Public Class ClsImportMGT7
                             Else
                                 frmWait.Close()
                                 Application.DoEvents()
-                                Dim res As DialogResult = MessageBox.Show(errMsg, dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(errMsg, dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
                         Else
                             frmWait.Close()
                             Application.DoEvents()
-                            Dim res As DialogResult = MessageBox.Show("Company not found.Do you want import company in registration masters.", dy.vvc, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+                            MessageBox.Show("Company not found.Do you want import company in registration masters.", dy.vvc, MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                         End If
                     End If
                 End If
@@ -399,7 +399,7 @@ Public Class ClsImportMGT7
             Application.DoEvents()
         Else
             ' Shown when the dialog was cancelled or the copy returned False.
-            Dim res As DialogResult = MessageBox.Show("Please select xml file", dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Please select xml file", dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub

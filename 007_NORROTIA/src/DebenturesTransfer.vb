@@ -610,7 +610,7 @@ Public Class DebenturesTransfer
                 waitForm.Close()
                 System.Windows.Forms.Application.DoEvents()
 
-                Dim resul_message As DialogResult = MessageBox.Show("the Data Deleted Successfully", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("the Data Deleted Successfully", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 ' A zero result closes the wait form and shows no message, so the sheet rows stay
                 ' in place.
@@ -621,7 +621,7 @@ Public Class DebenturesTransfer
             If debenArray.Count > 0 Then
 
                 DeletefromExcel()
-                Dim resul_message As DialogResult = MessageBox.Show("the Data Deleted Successfully", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("the Data Deleted Successfully", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Else
                 Dim res As DialogResult = MessageBox.Show("Data Already Deleted", Util.UserCaptionInfo, MessageBoxButtons.OK, MessageBoxIcon.Error)

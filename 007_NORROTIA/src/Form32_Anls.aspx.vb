@@ -143,7 +143,7 @@ Partial Public Class frm_Form32
                 ' name and the report code, so it can read and store that row's details on its
                 ' own.
                 frm_Form32_DtlsOfDirector_obj.Sendoption(CInt(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_DIRCODEA).Value), bfq, bfj, bfz, CStr(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_dir_firstnmdtlsA).Value), CInt(__nf299791cddd3d6664f667084.Rows(bfq).Cells(__gdv_FOTR_RPTCODE).Value))
-                Dim r As System.Windows.Forms.DialogResult = frm_Form32_DtlsOfDirector_obj.ShowDialog()
+                frm_Form32_DtlsOfDirector_obj.ShowDialog()
                 frm_Form32_DtlsOfDirector_obj = Nothing
             Else
                 MessageBox.Show(NO_DATA_TO_DISPLAY, ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -349,7 +349,7 @@ Partial Public Class frm_Form32
                                                 Dim result As System.Windows.Forms.DialogResult = MessageBox.Show("1st table-directors part, row " & CStr(i + 1) & ": Please update the Date of submission of form-37 of the directors whose name is present in the Table and mark their Appointment/ Resignation column properly", ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Information)
                                                 Dim Frm_DirectorMas_objs As New Frm_DirectorMas
                                                 Frm_DirectorMas_objs.Sendoption()
-                                                Dim saveselections As System.Windows.Forms.DialogResult = Frm_DirectorMas_objs.ShowDialog()
+                                                Frm_DirectorMas_objs.ShowDialog()
                                                 m_dsGetData_Form32_Master_Retrieve()
                                                 Exit For
                                             Else
@@ -361,7 +361,7 @@ Partial Public Class frm_Form32
                                             Dim result As System.Windows.Forms.DialogResult = MessageBox.Show("1st table-directors part, row " & CStr(i + 1) & ": Please update the Date of submission of form-37 of the directors whose name is present in the Table and mark their Appointment/ Resignation column properly", ALERT_XBRL, MessageBoxButtons.OK, MessageBoxIcon.Information)
                                             Dim Frm_DirectorMas_objs As New Frm_DirectorMas
                                             Frm_DirectorMas_objs.Sendoption()
-                                            Dim saveselections As System.Windows.Forms.DialogResult = Frm_DirectorMas_objs.ShowDialog()
+                                            Frm_DirectorMas_objs.ShowDialog()
                                             m_dsGetData_Form32_Master_Retrieve()
                                             Exit For
                                         End If
@@ -448,7 +448,7 @@ Partial Public Class frm_Form32
                 End If
             Else
                 Dim frm_demoform_obj As New frm_demoform
-                Dim r As System.Windows.Forms.DialogResult = frm_demoform_obj.ShowDialog()
+                frm_demoform_obj.ShowDialog()
                 frm_demoform_obj = Nothing
             End If
         Else

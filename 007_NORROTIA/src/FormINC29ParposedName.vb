@@ -189,13 +189,13 @@ Public Class FormINC29ParposedName
             DataBind()
             frmwt.Close()
             Me.Refresh()
-            Dim Res As DialogResult = MessageBox.Show("Data updated Successfully ", gblMessageHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Data updated Successfully ", gblMessageHeading, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             frmwt.Close()
             ' Lets the closed wait window disappear from the screen before the modal error box
             ' appears.
             Application.DoEvents()
-            Dim Res As DialogResult = MessageBox.Show(wbTPErr.DatabaseError, gblMessageHeading, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(wbTPErr.DatabaseError, gblMessageHeading, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         From_BLL = Nothing
         frmwt.Dispose()

@@ -570,7 +570,7 @@ Public Class FormMGT_15vb
             ' When knTemp is set, frm_demoform is shown and no PDF is filled here.
             If knTemp Then
                 Dim objXMLEditor As New frm_demoform
-                Dim dlgResult As DialogResult = objXMLEditor.ShowDialog()
+                objXMLEditor.ShowDialog()
                 objXMLEditor = Nothing
             Else
                 Dim dlg As New SaveFileDialog
@@ -593,7 +593,7 @@ Public Class FormMGT_15vb
 
                         IO.File.Delete(F_Save)
                     Catch ex As Exception
-                        Dim dlgResult As DialogResult = MessageBox.Show(ex.Message)
+                        MessageBox.Show(ex.Message)
 
                     End Try
 

@@ -57,7 +57,7 @@ Public Class FormMOAdetais
     Private Sub btn_DtlsOfPromoter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_DtlsOfPromoter.Click
         Dim Frm As New FrmNonIndividual
         ' The dialog's result is not used; this screen does not reload after it closes.
-        Dim dg As DialogResult = Frm.ShowDialog()
+        Frm.ShowDialog()
         Frm = Nothing
     End Sub
 
@@ -89,7 +89,7 @@ Public Class FormMOAdetais
                 If e.RowIndex < 0 = False And e.ColumnIndex = 8 Then
                     Dim Frm As New frmdtsdirector
                     Frm.sendoption()
-                    Dim dg As DialogResult = Frm.ShowDialog()
+                    Frm.ShowDialog()
 
                     Frm = Nothing
 
@@ -98,7 +98,7 @@ Public Class FormMOAdetais
                     Dim Frm As New Frmregdir
                     ' Frmregdir is given the value in cell 5 of the clicked row.
                     Frm.SendOption(grd_DirectorDetails.Rows(e.RowIndex).Cells(5).Value)
-                    Dim dg As DialogResult = Frm.ShowDialog()
+                    Frm.ShowDialog()
                     Frm = Nothing
                 End If
             End If

@@ -194,7 +194,7 @@ Public Class FormSH_3
         Else
             Wait_Window.Close()
             Application.DoEvents()
-            Dim result1 As DialogResult = MessageBox.Show(Wex.DatabaseError, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Wex.DatabaseError, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         Data_From_SH3_BLL = Nothing
         Wait_Window.Dispose()
@@ -378,7 +378,7 @@ Public Class FormSH_3
             If e.RowIndex >= 0 And e.ColumnIndex = 17 Then
 
                 f.SendOption(CStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(17).Tag))
-                Dim result1 As DialogResult = f.ShowDialog()
+                f.ShowDialog()
                 If NullToValue(f._TextRemark, "").ToString.Trim.Length > 0 Then
                     grd__reg_FormSH2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "عرض الملاحظات"
                     grd__reg_FormSH2.Rows(e.RowIndex).Cells(17).ToolTipText = NullToValue(f._TextRemark, "").ToString.Trim
@@ -463,11 +463,11 @@ Public Class FormSH_3
                         LoadGrid()
                         Wait_Window.Close() 'Close form of Wait
                         Application.DoEvents()
-                        Dim result1 As DialogResult = MessageBox.Show("تم المسح بنجاح" & vbCrLf, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("تم المسح بنجاح" & vbCrLf, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
                         Wait_Window.Close() 'Close form of Wait
                         Application.DoEvents()
-                        Dim result1 As DialogResult = MessageBox.Show("حدث خطأ أثناء المسح " & vbCrLf, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("حدث خطأ أثناء المسح " & vbCrLf, _accountof, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             Catch ex As Exception
@@ -839,7 +839,7 @@ Public Class FormSH_3
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim f As New princhg
         f.sendoption("NewRec", dtp_Dated, dtp_from)
-        Dim result1 As DialogResult = f.ShowDialog()
+        f.ShowDialog()
         f = Nothing
     End Sub
 

@@ -373,11 +373,11 @@ Public Class FormSH_6
                         fill_grd_with_ds()
                         _frmwait.Close()
                         Application.DoEvents()
-                        Dim result2 As DialogResult = System.Windows.Forms.MessageBox.Show("The register deleted succefuly", DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        System.Windows.Forms.MessageBox.Show("The register deleted succefuly", DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
                         _frmwait.Close()
                         Application.DoEvents()
-                        Dim result2 As DialogResult = System.Windows.Forms.MessageBox.Show("The register deleteing failure.", DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        System.Windows.Forms.MessageBox.Show("The register deleteing failure.", DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
 
@@ -477,7 +477,7 @@ Public Class FormSH_6
                     Dim _DateOptionvisted As Date = CDate(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(4).Value)
                     Dim _DateONExeracised As Date = CDate(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(6).Value)
                     If _DateOptionvisted.Date > _DateONExeracised.Date Then
-                        Dim xResult As DialogResult = System.Windows.Forms.MessageBox.Show("Date of Option " & IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(3).Value, "").Trim, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        System.Windows.Forms.MessageBox.Show("Date of Option " & IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(3).Value, "").Trim, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         e.Cancel = True
                     Else
                         If Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.Red Then
@@ -497,7 +497,7 @@ Public Class FormSH_6
                     Dim numOption As Long = CLng(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(10).Value)
                     Dim numOpUsed As Long = CLng(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(11).Value)
                     If numOption < numOpUsed Then
-                        Dim xResult As DialogResult = System.Windows.Forms.MessageBox.Show("Number of shares by the Option  " & IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(8).Value, "").Trim, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        System.Windows.Forms.MessageBox.Show("Number of shares by the Option  " & IsNullValue(Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(8).Value, "").Trim, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         e.Cancel = True
                     Else
                         If Me.grd__reg_FormSH2.Rows(e.RowIndex).Cells(9).Style.BackColor = Color.Red Then
@@ -586,7 +586,7 @@ Public Class FormSH_6
         Else
             _frmwait.Close()
             Application.DoEvents()
-            Dim result2 As DialogResult = System.Windows.Forms.MessageBox.Show(_exp_err.DatabaseError, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            System.Windows.Forms.MessageBox.Show(_exp_err.DatabaseError, DialogTitle.DlgCaptionConfirm, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         dlForm = Nothing
         _frmwait.Dispose()

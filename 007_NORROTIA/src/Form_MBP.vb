@@ -349,7 +349,7 @@ Public Class Form_MBP
             If e.RowIndex >= 0 And e.ColumnIndex = 5 Then
 
                 FRM_R.SendOption(CStr(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(5).Tag))
-                Dim o As DialogResult = FRM_R.ShowDialog
+                FRM_R.ShowDialog
                 ' The label choice uses the same rule as SetDefaultValue_AddPrtis, so a loaded row
                 ' and an edited row look alike.
                 If getValue_checkNULL(FRM_R._TextRemark, "String").ToString.Trim.Length > 0 Then
@@ -364,7 +364,7 @@ Public Class Form_MBP
             End If
             If e.RowIndex >= 0 And e.ColumnIndex = 8 Then
                 FRM_R.SendOption(CStr(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).Tag))
-                Dim o As DialogResult = FRM_R.ShowDialog
+                FRM_R.ShowDialog
                 If getValue_checkNULL(FRM_R._TextRemark, "String").ToString.Trim.Length > 0 Then
                     grd__reg_FormCHG4.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "متوفر"
                     grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).ToolTipText = getValue_checkNULL(FRM_R._TextRemark, "String").ToString.Trim
@@ -377,7 +377,7 @@ Public Class Form_MBP
 
             If e.RowIndex >= 0 And e.ColumnIndex = 21 Then
                 FRM_R.SendOption(CStr(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(21).Tag))
-                Dim o As DialogResult = FRM_R.ShowDialog
+                FRM_R.ShowDialog
                 If getValue_checkNULL(FRM_R._TextRemark, "String").ToString.Trim.Length > 0 Then
                     grd__reg_FormCHG4.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = "متوفر"
                     grd__reg_FormCHG4.Rows(e.RowIndex).Cells(21).ToolTipText = getValue_checkNULL(FRM_R._TextRemark, "String").ToString.Trim
@@ -463,7 +463,7 @@ Public Class Form_MBP
             wait.Close()
             Application.DoEvents()
             ' Shows the error from PTRE_Except with Retry and Cancel buttons.
-            Dim result2 As DialogResult = MessageBox.Show(PTRE_Except.DatabaseError, MsgTitle, MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
+            MessageBox.Show(PTRE_Except.DatabaseError, MsgTitle, MessageBoxButtons.RetryCancel, MessageBoxIcon.Error)
         End If
         B_MBP = Nothing
         wait.Dispose()
@@ -592,12 +592,12 @@ Public Class Form_MBP
                         Else
                             wait.Close()
                             Application.DoEvents()
-                            Dim result2 As DialogResult = MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     Catch ex As Exception
                         wait.Close()
                         Application.DoEvents()
-                        Dim result3 As DialogResult = MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("لم يتم حذف الصف", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
 
                 End If
@@ -767,7 +767,7 @@ Public Class Form_MBP
                     Dim firstDate As Date = CDate(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Value)
                     Dim secondDate As Date = CDate(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(10).Value)
                     If secondDate.Date < firstDate.Date Then
-                        Dim result2 As DialogResult = MessageBox.Show("The resolution date is earlier than the transaction date.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("The resolution date is earlier than the transaction date.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
                         ' Only cells currently red are reset. Cells without a red mark keep
                         ' whatever back color they had.
@@ -786,7 +786,7 @@ Public Class Form_MBP
                     Dim startDate As Date = CDate(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Value)
                     Dim sellDate As Date = CDate(grd__reg_FormCHG4.Rows(e.RowIndex).Cells(11).Value)
                     If sellDate.Date < startDate.Date Then
-                        Dim result3 As DialogResult = MessageBox.Show("The selling date is earlier than the transaction date.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("The selling date is earlier than the transaction date.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
                         If grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Style.BackColor = Color.Red Then
                             grd__reg_FormCHG4.Rows(e.RowIndex).Cells(3).Style.BackColor = Color.White

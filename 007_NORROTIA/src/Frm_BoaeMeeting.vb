@@ -505,13 +505,13 @@ Public Class Frm_BoaeMeeting
 
                 btnSave.Text = "Clear"
 
-                Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Data Updated Successfully", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Data Updated Successfully", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 FR_wait.Close()
                 System.Windows.Forms.Application.DoEvents()
 
                 Ds_Board = obj_Meet.GetRecord1(GlobVar.giUserid, mintMode, Exc)
-                Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Data updated successfully for the selected records.", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Data updated successfully for the selected records.", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
 
@@ -677,15 +677,15 @@ Public Class Frm_BoaeMeeting
         ' The date picker shows a check box and starts unticked, so a date counts only once the
         ' user ticks it.
         If Not dt_Appointment.Checked Then
-            Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Please Enter a valid Date", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter a valid Date", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dt_Appointment.Focus()
             valid = False
         ElseIf Val(txt_no.Text) <= 0 Then
             Dim dd As Boolean = txt_no.Focus()
             If rb_subYes.Checked Then
-                Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Please Enter a valid number of Board Members", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Please Enter a valid number of Board Members", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Please Enter a valid number of Committee Members", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Please Enter a valid number of Committee Members", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             valid = False
         Else
@@ -711,11 +711,11 @@ Public Class Frm_BoaeMeeting
                 Next
                 ' Zero or one ticked Attend rows fail with separate messages; two or more pass.
                 If intI = 0 Then
-                    Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Please Choose minimum 1 Director ", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Please Choose minimum 1 Director ", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     valid = False
                     Dim ds As Boolean = gdv_BalSheet.Focus()
                 ElseIf intI = 1 Then
-                    Dim drII As System.Windows.Forms.DialogResult = MessageBox.Show("Please Choose minimum 2 Director ", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Please Choose minimum 2 Director ", GlobVar.gCompanyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     valid = False
                     Dim ds As Boolean = gdv_BalSheet.Focus()
                 End If

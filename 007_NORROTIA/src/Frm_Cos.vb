@@ -192,10 +192,10 @@ Public Class Frm_Cos
                 ' Prev_FolioNo from that insert.
                 UpdateTransfer()
             Else
-                Dim Dlresult As DialogResult = MessageBox.Show("Some problem occured during saving.")
+                MessageBox.Show("Some problem occured during saving.")
             End If
         Else
-            Dim Dlresult As DialogResult = MessageBox.Show("Amount is not updated properly.Please select proper data.")
+            MessageBox.Show("Amount is not updated properly.Please select proper data.")
         End If
     End Sub
 
@@ -309,7 +309,7 @@ Public Class Frm_Cos
 
         Catch ex As Exception
             btn_Save.Enabled = False
-            Dim Dlresult As DialogResult = MessageBox.Show("Some problem occured during loading.")
+            MessageBox.Show("Some problem occured during loading.")
         End Try
 
     End Sub
@@ -589,7 +589,7 @@ Public Class Frm_Cos
         If ShareLedgerFolio_Bll.Insert(objBrasatiaException, web_session.dbConn) = True Then
             ' The form closes before the confirmation box appears.
             Me.Close()
-            Dim Dlresult As DialogResult = MessageBox.Show("Successfully Transfer.Thank you")
+            MessageBox.Show("Successfully Transfer.Thank you")
         End If
     End Sub
 

@@ -550,7 +550,7 @@ Public Class frm_Noticedir12
                         If (txt.Tag Is Nothing) Then GoTo lv
 
                         If txt.Text.Trim.Length = 0 Then
-                            Dim res As DialogResult = System.Windows.Forms.MessageBox.Show("Please Insert Proper Details", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            System.Windows.Forms.MessageBox.Show("Please Insert Proper Details", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             saveclick = False
                             txt.Focus()
                             Exit Sub
@@ -586,7 +586,7 @@ Public Class frm_Noticedir12
                         ' This check also covers the "nouse" companion combos, so every case and
                         ' format combo needs a selection as well.
                         If cmb.Text.Trim.Length = 0 Then
-                            Dim res As DialogResult = System.Windows.Forms.MessageBox.Show("Please select proper Option", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            System.Windows.Forms.MessageBox.Show("Please select proper Option", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             saveclick = False
                             cmb.Focus()
                             Exit Sub
@@ -645,7 +645,7 @@ Public Class frm_Noticedir12
                         Dim Dtp As DateTimePicker = ctrl
                         If (Dtp.Tag Is Nothing) Then GoTo lv
                         If Dtp.Checked = False Then
-                            Dim res As DialogResult = System.Windows.Forms.MessageBox.Show("Please select appropriate Date by enabling the check box", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            System.Windows.Forms.MessageBox.Show("Please select appropriate Date by enabling the check box", gLoginName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             saveclick = False
                             Dtp.Focus()
                             Exit Sub
@@ -812,7 +812,7 @@ lv:
 
                         Using frmDSC As New WebUtilCs.SignPDFNew.frm_PdfSign
                         frmDSC.SendOption(broc, SaveAsFile.FileName, 2)
-                        Dim res As DialogResult = frmDSC.ShowDialog
+                        frmDSC.ShowDialog
                         If frmDSC.IsProcessdone Then
                             If System.IO.File.Exists(SaveAsFile.FileName) Then
                                 Dim p As Process = Process.Start(SaveAsFile.FileName)

@@ -15,10 +15,10 @@ Public Class Frm_UnisTime
                     System.Windows.Forms.MessageBox.Show("Time updated Sucessfully.", "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
                     Me.Close()
                 Else
-                    Dim result As DialogResult = System.Windows.Forms.MessageBox.Show(excep.DatabaseError, "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+                    System.Windows.Forms.MessageBox.Show(excep.DatabaseError, "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                 End If
             Else
-                Dim result As DialogResult = System.Windows.Forms.MessageBox.Show("Time in microseconds should be greater than 1000 microseconds(1 sec).", "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+                System.Windows.Forms.MessageBox.Show("Time in microseconds should be greater than 1000 microseconds(1 sec).", "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
             End If
         Else
             System.Windows.Forms.MessageBox.Show("Please enter time in microseconds.", "UNISIGN", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)

@@ -44,7 +44,7 @@ Public Class Frm_exportfile
         Dim keyStore As X509Store = Nothing
         Try
             If txt_password.Text = "" Or txt_path.Text = "" Then
-                Dim resul As DialogResult = MessageBox.Show("Please enter require field.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("Please enter require field.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
             ' Leading and trailing spaces are ignored in this comparison, but the export uses the
@@ -82,7 +82,7 @@ Public Class Frm_exportfile
             Dim bytArr() As Byte = newCert.Export(X509ContentType.Pfx, txt_password.Text)
             System.IO.File.WriteAllBytes(txt_path.Text, bytArr)
             If Callby = 0 Then
-                Dim resul As DialogResult = MessageBox.Show("Export certificate complete.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Export certificate complete.", MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
             keyStore.Close()
@@ -93,7 +93,7 @@ Public Class Frm_exportfile
             Me.Close()
 
         Catch ex As Exception
-            Dim resul As DialogResult = MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If keyStore IsNot Nothing Then keyStore.Close()
         End Try

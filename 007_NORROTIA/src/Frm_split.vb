@@ -241,14 +241,14 @@ Public Class Frm_split
         For i As Integer = 0 To Me.grd_shareSplit.Rows.Count - 1
             ' A row passes when To - (From - 1) equals its share count, e.g. 833 - 500 = 333.
             If (NVS((Me.grd_shareSplit.Rows(i).Cells(3).Value), "") - (NVS((Me.grd_shareSplit.Rows(i).Cells(2).Value), "") - 1) <> NVS((Me.grd_shareSplit.Rows(i).Cells(0).Value), "")) Then
-                Dim dr As System.Windows.Forms.DialogResult = MessageBox.Show("Please check transfer amount date is greater than the transfer amount allocation date against row No-" & CStr(i + 1))
+                MessageBox.Show("Please check transfer amount date is greater than the transfer amount allocation date against row No-" & CStr(i + 1))
                 rt = False
                 Exit Function
             End If
         Next
         ' Compares the summed grid total and the original holding as text, not as numbers.
         If Txt_totalshareheld.Text <> lbl_SplitShare.Text Then
-            Dim dr As System.Windows.Forms.DialogResult = MessageBox.Show("Total Number of shares doesn't match with No of Shares to be transfer")
+            MessageBox.Show("Total Number of shares doesn't match with No of Shares to be transfer")
             rt = False
         Else
             Return rt

@@ -227,13 +227,13 @@ Public Class Frmregdir
             Application.DoEvents()
             oSplash.Close()
             Me.grd_InterestDetails.Rows.Clear()
-            Dim Msg As DialogResult = MessageBox.Show("The Additional Information has been saved successfully.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("The Additional Information has been saved successfully.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             Application.DoEvents()
             oSplash.Close()
             ' The grid is kept on failure, and the message text comes from oException as filled by
             ' InsertAdddetails.
-            Dim Msg As DialogResult = MessageBox.Show(oException.DatabaseError, Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(oException.DatabaseError, Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
@@ -354,7 +354,7 @@ Public Class Frmregdir
 
         Else
             ' With no director chosen, iPid is 0 and only this question is shown.
-            Dim Choice As DialogResult = MessageBox.Show("Are you sure you want save an empty form?", Common.GCAPTION, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            MessageBox.Show("Are you sure you want save an empty form?", Common.GCAPTION, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         End If
     End Sub
 
@@ -396,9 +396,9 @@ Public Class Frmregdir
                     oForm32_BLL = New W23ACBLL.FormNoINC_BLL
                     If oForm32_BLL.Deleteadddetails(iNewIDD, Common.gstrcin) = True Then
                         Me.grd_InterestDetails.Rows.Remove(Me.grd_InterestDetails.Rows(ridx_Detail))
-                        Dim Msg As DialogResult = MessageBox.Show("Record has been deleted successfully.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Record has been deleted successfully.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        Dim Msg As DialogResult = MessageBox.Show("Record could not be deleted due to technical reasons.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Record could not be deleted due to technical reasons.", Common.GCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Else
                     Me.grd_InterestDetails.Rows.Remove(Me.grd_InterestDetails.Rows(ridx_Detail))
@@ -534,7 +534,7 @@ Public Class Frmregdir
         If IsLoginSuccess Then
             DCAPORTAL.DCAPortalData(ggform20IEHtmldoc)
         Else
-            Dim Choice As DialogResult = MessageBox.Show("Web Service DCA Temporarily not available. ", "Webservice Error", MessageBoxButtons.OK)
+            MessageBox.Show("Web Service DCA Temporarily not available. ", "Webservice Error", MessageBoxButtons.OK)
         End If
         If DCAPORTAL.Cls_DcaPortalentityAry IsNot Nothing Then
             If DCAPORTAL.Cls_DcaPortalentityAry.Count > 0 Then

@@ -796,7 +796,7 @@ Public Class RegisterKmp_Ex
                 Call MappingFromDbToexcel()
                 frm.Close()
                 System.Windows.Forms.Application.DoEvents()
-                Dim result1 As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(KmpMessages.DeleteDone, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                System.Windows.Forms.MessageBox.Show(KmpMessages.DeleteDone, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 frm.Close()
                 System.Windows.Forms.Application.DoEvents()
@@ -805,7 +805,7 @@ Public Class RegisterKmp_Ex
 
         Else
             DeleteData_in_ExelSheet()
-            Dim result1 As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(KmpMessages.DeleteDone, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            System.Windows.Forms.MessageBox.Show(KmpMessages.DeleteDone, MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
 

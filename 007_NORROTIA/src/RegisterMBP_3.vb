@@ -186,7 +186,7 @@ Public Class RegisterMBP_3
             CreateTreeData()
             waitForm.Close()
             Application.DoEvents()
-            Dim myResult As DialogResult = MessageBox.Show(ClsMain.ThseveDta_is_compl, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(ClsMain.ThseveDta_is_compl, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             waitForm.Close()
             Application.DoEvents()
@@ -329,7 +329,7 @@ Public Class RegisterMBP_3
                 myFrm_Remark.SendOption(CStr(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(5).Tag))
                 ' The dialog result is not checked: _TextRemark is taken as the new note however
                 ' the dialog closes.
-                Dim myResult As DialogResult = myFrm_Remark.ShowDialog()
+                myFrm_Remark.ShowDialog()
                 ' For example, if the user clears the text, _TextRemark is blank, the indicator
                 ' reverts to ClsMain.addRemid and the Tag is set to that blank text.
                 If ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim.Length > 0 Then
@@ -343,7 +343,7 @@ Public Class RegisterMBP_3
             End If
             If e.RowIndex >= 0 And e.ColumnIndex = 8 Then
                 myFrm_Remark.SendOption(CStr(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).Tag))
-                Dim myResult As DialogResult = myFrm_Remark.ShowDialog()
+                myFrm_Remark.ShowDialog()
                 If ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim.Length > 0 Then
                     Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ClsMain.smallRemid
                     Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(8).ToolTipText = ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim
@@ -355,7 +355,7 @@ Public Class RegisterMBP_3
             End If
             If e.RowIndex >= 0 And e.ColumnIndex = 21 Then
                 myFrm_Remark.SendOption(CStr(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(20).Tag))
-                Dim myResult As DialogResult = myFrm_Remark.ShowDialog()
+                myFrm_Remark.ShowDialog()
                 If ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim.Length > 0 Then
                     Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ClsMain.smallRemid
                     Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(20).ToolTipText = ClsUtility.CheckNull(myFrm_Remark._TextRemark, "String").ToString.Trim
@@ -439,7 +439,7 @@ Public Class RegisterMBP_3
             Exit Function
         End If
         If Not Me.dtp_from.Checked Then
-            Dim myResult As DialogResult = MessageBox.Show("Please select the end date.", "End date", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please select the end date.", "End date", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             CheckDate = False
             Exit Function
         End If
@@ -526,7 +526,7 @@ Public Class RegisterMBP_3
                         CreateTreeData()
                         waitForm.Close()
                         Application.DoEvents()
-                        Dim myResult As DialogResult = MessageBox.Show(ClsMain.MsganyRecordisdeleted, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show(ClsMain.MsganyRecordisdeleted, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
                         waitForm.Close()
                         Application.DoEvents()
@@ -624,7 +624,7 @@ Public Class RegisterMBP_3
                     Dim myDate_from As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Value)
                     Dim time_to As DateTime = CDate(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value)
                     If (myDate_from.Date > time_to.Date) Then
-                        Dim myResult As DialogResult = MessageBox.Show(CStr(ClsMain.diposal_DateError & ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value, "String").Trim), ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(CStr(ClsMain.diposal_DateError & ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(16).Value, "String").Trim), ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
                         If Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.Red Then
                             Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.White
@@ -640,7 +640,7 @@ Public Class RegisterMBP_3
             If e.ColumnIndex = 23 Then
                 If ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(23).Value, "Text").Trim.Length > 0 Then
                     If ClsValidation.IsNumber(CStr(ClsUtility.CheckNull(Me.grd__reg_FormCHG4.Rows(e.RowIndex).Cells(23).Value, "String").Trim)) = False Then
-                        Dim myResult As DialogResult = MessageBox.Show(ClsMain.wrongDatecolum, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(ClsMain.wrongDatecolum, ClsMain.TblTxt, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.grd__reg_FormCHG4.Focus()
                         Exit Sub
                     End If

@@ -171,11 +171,11 @@ Public Class Register_SH_2
             Call AddMasterData()
             frm.Close()
             Me.Refresh()
-            Dim msg As DialogResult = MessageBox.Show("Data Save Successfully..!", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Data Save Successfully..!", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             frm.Close()
             Application.DoEvents()
-            Dim msg As DialogResult = MessageBox.Show(ex.DatabaseError, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.DatabaseError, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
         bll_form_SH_2 = Nothing
@@ -543,7 +543,7 @@ Public Class Register_SH_2
 
         If dtp_Dated.Checked = False Then
 
-            Dim msg As DialogResult = MessageBox.Show("Please Select From Date", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Select From Date", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Check_Date_Range = False
             Exit Function
@@ -552,7 +552,7 @@ Public Class Register_SH_2
 
         If dtp_from.Checked = False Then
 
-            Dim msg As DialogResult = MessageBox.Show("Please Select Dated", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Select Dated", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Check_Date_Range = False
             Exit Function
@@ -564,7 +564,7 @@ Public Class Register_SH_2
 
             If dtp_Dated.Value.Date < dtp_from.Value.Date Then
 
-                Dim msg As DialogResult = MessageBox.Show("From Date Must Be Less Then or Equal To Dated..!", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("From Date Must Be Less Then or Equal To Dated..!", "Data Entry Form", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Check_Date_Range = False
                 Exit Function
             End If
@@ -619,7 +619,7 @@ Public Class Register_SH_2
                 If ATOSNULL(grd__reg_FormSH2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, "c").Trim.Length > 1 Then
                     If Not IsValidDate(NullToStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(e.ColumnIndex).Value).Trim) Then
 
-                        Dim msg As DialogResult = MessageBox.Show("Invalid Date...", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Invalid Date...", dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         e.Cancel = True
                         Exit Sub
                     End If
@@ -632,7 +632,7 @@ Public Class Register_SH_2
                     Dim date1 As DateTime = grd__reg_FormSH2.Rows(e.RowIndex).Cells(6).Value
 
                     If CDate(grd__reg_FormSH2.Rows(e.RowIndex).Cells(4).Value).Date < date1.Date Then
-                        Dim msg As DialogResult = MessageBox.Show("Date Issue/Regestration Should be Grether then Date of original share of Row " & NullToStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(1).Value).Trim, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Date Issue/Regestration Should be Grether then Date of original share of Row " & NullToStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(1).Value).Trim, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
 
                         If grd__reg_FormSH2.Rows(e.RowIndex).Cells(6).Style.BackColor = Color.Red Then
@@ -652,7 +652,7 @@ Public Class Register_SH_2
                     Dim date2 As DateTime = grd__reg_FormSH2.Rows(e.RowIndex).Cells(4).Value
                     Dim date1 As DateTime = grd__reg_FormSH2.Rows(e.RowIndex).Cells(11).Value
                     If date2.Date > date1.Date Then
-                        Dim msg As DialogResult = MessageBox.Show("Date Issue/Regestration Should be <= Date of original share of Row " & NullToStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(1).Value).Trim, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Date Issue/Regestration Should be <= Date of original share of Row " & NullToStr(grd__reg_FormSH2.Rows(e.RowIndex).Cells(1).Value).Trim, dy.prg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
 
                         If grd__reg_FormSH2.Rows(e.RowIndex).Cells(4).Style.BackColor = Color.Red Then

@@ -48,7 +48,7 @@ Public Class ClsRtf
     Public Function GetBookMarklist(ByVal Templatefilename As String) As Hashtable
         _HT = New Hashtable
         If Not System.IO.Directory.Exists(rtfpath) Then
-            Dim drfile As DialogResult = MessageBox.Show("Template Folder Doesn't Exit**ERR449", "Registration", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Template Folder Doesn't Exit**ERR449", "Registration", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             If System.IO.File.Exists(rtfpath & "\" & Templatefilename) Then
                 Dim guid As String
@@ -201,7 +201,7 @@ Public Class ClsRtf
                 Catch ex As Exception
                     ' A failed save is reported to the user here; the outer Catch only sees errors
                     ' not caught by this one.
-                    Dim drfile As DialogResult = MessageBox.Show("Unable to save the report")
+                    MessageBox.Show("Unable to save the report")
                 End Try
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -291,7 +291,7 @@ Public Class ClsRtf
             Catch ex As Exception
             End Try
         Else
-            Dim drfile As DialogResult = MessageBox.Show("Template Folder Doesn't Exit**ERR449", "Registration", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Template Folder Doesn't Exit**ERR449", "Registration", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         Return ReturnVal
     End Function

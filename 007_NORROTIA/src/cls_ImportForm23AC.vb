@@ -221,7 +221,7 @@ Partial Public Class cls_ImportForm23AC
                             frm_wait_object.Close()
                             Application.DoEvents()
 
-                            Dim msgimport As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                            MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
 
                         Else
                             ' The wait form is hidden rather than closed so that it can be shown
@@ -240,7 +240,7 @@ Partial Public Class cls_ImportForm23AC
                                 frm_wait_object.Close()
                                 Application.DoEvents()
 
-                                Dim msgcontinue As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                                MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
 
                             Else
                                 frm_wait_object.Close()
@@ -272,7 +272,7 @@ Partial Public Class cls_ImportForm23AC
                             frm_wait_object.Close()
                             Application.DoEvents()
 
-                            Dim msgimport As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                            MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
 
                         Else
                             frm_wait_object.Hide()
@@ -288,7 +288,7 @@ Partial Public Class cls_ImportForm23AC
                                 frm_wait_object.Close()
                                 Application.DoEvents()
 
-                                Dim msgcontinue As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                                MessageBox.Show("XBRL Instance of Form 23 AC/ACA Imported Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
 
                             Else
                                 frm_wait_object.Close()
@@ -302,7 +302,7 @@ Partial Public Class cls_ImportForm23AC
                         frm_wait_object.Close()
                         Application.DoEvents()
 
-                        Dim msgdatepresent As DialogResult = MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                        MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
                     End If
 
                 Else
@@ -345,7 +345,7 @@ Partial Public Class cls_ImportForm23AC
                             frm_wait_object.Close()
                             Application.DoEvents()
 
-                            Dim msgimport As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Loaded Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                            MessageBox.Show("XBRL Instance of Form 23 AC/ACA Loaded Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
                         End If
 
                     ElseIf str_formType = "Form23AC" Then
@@ -372,7 +372,7 @@ Partial Public Class cls_ImportForm23AC
                             frm_wait_object.Close()
                             Application.DoEvents()
 
-                            Dim msgimport As DialogResult = MessageBox.Show("XBRL Instance of Form 23 AC/ACA Loaded Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                            MessageBox.Show("XBRL Instance of Form 23 AC/ACA Loaded Successfully", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
                         End If
 
                     Else
@@ -380,7 +380,7 @@ Partial Public Class cls_ImportForm23AC
                         frm_wait_object.Close()
                         Application.DoEvents()
 
-                        Dim msgdatepresent As DialogResult = MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+                        MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
                     End If
 
                 End If
@@ -393,7 +393,7 @@ Partial Public Class cls_ImportForm23AC
             Application.DoEvents()
         Else
 
-            Dim msgimport As DialogResult = MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
+            MessageBox.Show("Please Load the correct XBRL Instance of Form 23", "XBRL Information", MessageBoxButtons.OK, MessageBoxIcon.None)
         End If
 
 

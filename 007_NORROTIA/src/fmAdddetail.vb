@@ -250,7 +250,7 @@ Public Class fmAdddetail
 
         If (_tarnsadd.Insert(_webexpction, vvs)) Then
 
-            Dim result4 As DialogResult = MessageBox.Show("เพิ่มข้อมูลซื้อขายสำเร็จ", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("เพิ่มข้อมูลซื้อขายสำเร็จ", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Call _getformthisday()
             Call _setformthisdata(Me.cmb_CategoryOfShare.ItemData(cmb_CategoryOfShare.SelectedIndex), Me.Cmb_CtNm.ItemData(Cmb_CtNm.SelectedIndex))
         End If
@@ -294,7 +294,7 @@ Public Class fmAdddetail
 
         If (_tarnsadd.Insert(_webexpction, vvs)) Then
 
-            Dim result4 As DialogResult = MessageBox.Show("แก้ไขข้อมูลซื้อขายสำเร็จ", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("แก้ไขข้อมูลซื้อขายสำเร็จ", vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
     ''' <summary>

@@ -71,7 +71,7 @@ Public Class frm_23B
         If Firstopencall = True Then
             GeneratePDF()
         Else
-            Dim dlgResult As DialogResult = MessageBox.Show(QRYCLOSE2, TitleForMessageBox, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            MessageBox.Show(QRYCLOSE2, TitleForMessageBox, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         End If
     End Sub
@@ -272,16 +272,16 @@ Public Class frm_23B
         End If
 
         If Not dt_AccTobeAuditedFrom.Checked Then
-            Dim dlgResult As DialogResult = MessageBox.Show("Please enter the start date of the financial year.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the start date of the financial year.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = dt_AccTobeAuditedFrom.Focus()
         ElseIf Not dt_AccTobeAuditedTo.Checked Then
-            Dim dlgResult As DialogResult = MessageBox.Show("Please enter the end date of the financial year.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please enter the end date of the financial year.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = dt_AccTobeAuditedTo.Focus()
         ElseIf Not dt_DateRecptintimation.Checked Then
             MessageBox.Show("Please enter the date of receipt of intimation of appointment.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dt_DateRecptintimation.Focus()
         ElseIf rb_WhtrAudiAppt_Yes.Checked AndAlso dt_DateAnnualGMeeting.Value.Date > dt_DateRecptintimation.Value.Date Then
-            Dim dlgResult As DialogResult = MessageBox.Show("The date of receipt of intimation cannot be earlier than the date of annual general meeting.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("The date of receipt of intimation cannot be earlier than the date of annual general meeting.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
             dt_DateRecptintimation.Focus()
         ElseIf cmb_AudNameorFirm.SelectedIndex = -1 Then
             MessageBox.Show("Please select the auditor.", TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -338,13 +338,13 @@ Public Class frm_23B
 
             frm_wait.Close()
             Application.DoEvents()
-            Dim DlgResult As DialogResult = MessageBox.Show(SAVEMESSAGE, TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(SAVEMESSAGE, TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Else
             frm_wait.Close()
             Application.DoEvents()
 
-            Dim DlgResult As DialogResult = MessageBox.Show(objBrasatiaException.DatabaseError, TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.[Error])
+            MessageBox.Show(objBrasatiaException.DatabaseError, TitleForMessageBox, MessageBoxButtons.OK, MessageBoxIcon.[Error])
 
         End If
 

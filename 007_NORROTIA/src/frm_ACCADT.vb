@@ -595,7 +595,7 @@ Public Class frm_ACCADT
 
                     If (txtctrl.Text.Trim.Length) = 0 Then
 
-                        Dim MsgResponse As DialogResult = MessageBox.Show("Please enter value.", G_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("Please enter value.", G_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         m_iscanceled = True
                         Dim blnValue1 As Boolean = txtctrl.Focus()
                         Exit Sub
@@ -637,7 +637,7 @@ Public Class frm_ACCADT
                 Dim cobtext As WebControl.WebCombo = ctrl
                 If cobtext.Tag IsNot Nothing Then
                     If cobtext.Text.Trim.Length = 0 Then
-                        Dim MsgResponse As DialogResult = MessageBox.Show("Please select value.", G_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        MessageBox.Show("Please select value.", G_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         m_iscanceled = True
                         Dim blnValue1 As Boolean = cobtext.Focus()
                         Exit Sub

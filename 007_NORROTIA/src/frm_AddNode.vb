@@ -68,11 +68,11 @@ Public Class frm_AddNode
                 End If
             Else
                 ' The insert call fills the exception object passed to it with the error text.
-                Dim rv As DialogResult = MessageBox.Show(_objException.DatabaseError, MESSAGE_TITLE_STR, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(_objException.DatabaseError, MESSAGE_TITLE_STR, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
             ' Focus returns to the name box so the user can type it at once.
-            Dim rv As DialogResult = MessageBox.Show("יש להכניס שם לצומת חדש.", MESSAGE_TITLE_STR, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("יש להכניס שם לצומת חדש.", MESSAGE_TITLE_STR, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim lv As Boolean
             lv = txt_NodeName.Focus
         End If

@@ -126,7 +126,7 @@ Public Class frm_AddPromoter
         End If
 
         If (cmb_Category.Text = "Director" And txt_DIN.Text.Trim.Length = 0) Or (cmb_Category.Text = "Director" And Not txt_DIN.ValidateText()) Then
-            Dim rsp As DialogResult = MessageBox.Show("Please enter a valid DIN ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please enter a valid DIN ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.txt_DIN.Focus()
             Return Fvalidated
         End If
@@ -135,7 +135,7 @@ Public Class frm_AddPromoter
         ' so "ab12" and "AB12" count as the same value; the row being edited is skipped.
         For i As Integer = 0 To frmMain_8A.ListView_PromoterDirector.Items.Count - 1
             If Not (m_IsEditMode AndAlso i = m_RecordNo) AndAlso frmMain_8A.ListView_PromoterDirector.Items(i).SubItems(1).Text.ToLower() = Me.txt_DIN.Text.Trim.ToLower Then
-                Dim rsp As DialogResult = MessageBox.Show("Record Already Exists, Please Enter another Value", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("Record Already Exists, Please Enter another Value", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.txt_DIN.Focus()
                 Exit Function
             End If
@@ -145,14 +145,14 @@ Public Class frm_AddPromoter
         ' is rejected; other categories accept any non-empty length.
         If Me.cmb_Category.Text = "Director" Then
             If Me.txt_DIN.Text.Trim.Length <> 8 Then
-                Dim rsp As DialogResult = MessageBox.Show(" Please Enter a Valid Din  ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(" Please Enter a Valid Din  ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Me.txt_DIN.Focus()
                 Exit Function
             End If
         End If
 
         If Me.txt_Name.Text.Trim.Length = 0 Then
-            Dim rsp As DialogResult = MessageBox.Show("Please Enter the Name ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please Enter the Name ", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.txt_Name.Focus()
         Else
             Fvalidated = True

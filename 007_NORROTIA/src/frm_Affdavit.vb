@@ -360,7 +360,7 @@ Public Class frm_Affdavit
                 txtbox = DirectCast(ctrl, System.Windows.Forms.TextBox)
                 If Not txtbox.Tag Is Nothing Then
                     If txtbox.Text.Trim.Length = 0 Then
-                        Dim myMessageBox As DialogResult = MessageBox.Show("Please insert data of /सूचना डाटा डालें ..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                        MessageBox.Show("Please insert data of /सूचना डाटा डालें ..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         qestioncheck = False
                         txtbox.Focus()
                         Exit Sub
@@ -392,7 +392,7 @@ Public Class frm_Affdavit
                 s_combo = DirectCast(ctrl, WebControl.WebCombo)
                 If Not s_combo.Tag Is Nothing Then
                     If s_combo.Text.Trim.Length = 0 Then
-                        Dim myMessageBox As DialogResult = MessageBox.Show("Please select combo values/कृपया कॉम्बो का चयन करें..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                        MessageBox.Show("Please select combo values/कृपया कॉम्बो का चयन करें..", CommanClass.VVCMsg, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                         qestioncheck = False
                         s_combo.Focus()
                         Exit Sub

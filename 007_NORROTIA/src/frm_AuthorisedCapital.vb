@@ -112,7 +112,7 @@ Public Class frm_AuthorisedCapital
         Try
 
             If Len(Trim(txt_CategoryofShare.Text)) = 0 Then
-                Dim RetVal3 As DialogResult = MessageBox.Show("Please enter Share Class Name.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("Please enter Share Class Name.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txt_CategoryofShare.Focus()
                 Exit Function
             End If
@@ -121,7 +121,7 @@ Public Class frm_AuthorisedCapital
             If Addnew Then
                 Dim objShareClass As New W23ACBLL.AuthCapital_BLL()
                 If objShareClass.IsExistShareCategory(txt_CategoryofShare.Text.Trim(), Authid, FromSource.SourceReg, BrasatiaException.BrasatiaException.getNewObject()) Then
-                    Dim RetVal1 As DialogResult = MessageBox.Show("Share Class Name already exists.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Share Class Name already exists.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     txt_CategoryofShare.Focus()
                     Exit Function
                 End If
@@ -135,7 +135,7 @@ Public Class frm_AuthorisedCapital
             End If
             If cmb_Typeofshares.SelectedIndex = 1 Then
                 If cmb_SubTypeEquityShare.SelectedIndex = 0 Then
-                    Dim RetVal2 As DialogResult = MessageBox.Show("Please select Sub Type of Equity Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Please select Sub Type of Equity Share.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     cmb_SubTypeEquityShare.Focus()
                     Exit Function
                 End If
@@ -244,7 +244,7 @@ Public Class frm_AuthorisedCapital
                         Me.btn_ShareSetting.Visible = False
                     Else
                         Me.btn_ShareSetting.Visible = True
-                        Dim RetVal3 As DialogResult = MessageBox.Show("Please set Share Foliong setting.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Please set Share Foliong setting.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
                 ' Both datasets are reloaded in the usual order so the list shows the saved row
@@ -266,7 +266,7 @@ Public Class frm_AuthorisedCapital
                 Application.DoEvents()
                 ' On failure the business layer's DatabaseError text is shown, and the form keeps
                 ' its entries.
-                Dim RetVal1 As DialogResult = MessageBox.Show(ObjBrasatiaException.DatabaseError, msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ObjBrasatiaException.DatabaseError, msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End If
             F_Wait.Dispose()
@@ -769,7 +769,7 @@ Public Class frm_AuthorisedCapital
             clsIssuedCapitalMaster = New W23ACBLL.IssuedCapitalMaster_BLL()
             IsExist = clsIssuedCapitalMaster.IsExist_InIssuedCapitalMaster(ShareClassId, FromSource.SourceReg, ObjBrasatiaException)
             If IsExist Then
-                Dim RetVal1 As DialogResult = MessageBox.Show("This share class is used in Issued Capital and cannot be deleted.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("This share class is used in Issued Capital and cannot be deleted.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
                 ObjBrasatiaException = BrasatiaException.BrasatiaException.getNewObject()
                 clsAuthCapital = New W23ACBLL.AuthCapital_BLL()
@@ -785,9 +785,9 @@ Public Class frm_AuthorisedCapital
                         get_datalist_ShareRepository()
                         fillListView_mst_AuthCapital()
                         clsAuthCapital = Nothing
-                        Dim RetVal2 As DialogResult = MessageBox.Show("Record deleted successfully.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("Record deleted successfully.", msg_title, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        Dim RetVal3 As DialogResult = MessageBox.Show(ObjBrasatiaException.DatabaseError, msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show(ObjBrasatiaException.DatabaseError, msg_title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             End If
@@ -841,7 +841,7 @@ Public Class frm_AuthorisedCapital
             frm_ShareFolio = New frm_ShareFolioSetting()
             frm_ShareFolio.Sendoption("Share Folio Setting", mSelectIndex, 1)
 
-            Dim retval As DialogResult = frm_ShareFolio.ShowDialog()
+            frm_ShareFolio.ShowDialog()
             mSelectIndex = 0
             btn_ShareSetting.Visible = False
             pClear_Fields()
@@ -932,7 +932,7 @@ Public Class frm_AuthorisedCapital
         frm_ChangeinAuthCap = New frm_ChangeinAuthorisedCapital
         frm_ChangeinAuthCap.Sendoption("Change of Authorised Capital", Authid)
 
-        Dim retval As DialogResult = frm_ChangeinAuthCap.ShowDialog()
+        frm_ChangeinAuthCap.ShowDialog()
         get_datalist()
         get_datalist_ShareRepository()
         fillListView_mst_AuthCapital()
@@ -960,7 +960,7 @@ Public Class frm_AuthorisedCapital
 
         frm_ShareFolio.Sendoption("Share Folio Setting", Authid, 1)
 
-        Dim retval As DialogResult = frm_ShareFolio.ShowDialog()
+        frm_ShareFolio.ShowDialog()
         get_datalist()
         fillListView_mst_AuthCapital()
         If Authid > 0 Then

@@ -175,14 +175,14 @@ Public Class frm_BoardMeetingList
 
             If delFlag = True Then
                 Call FillData_Table()
-                Dim dr As DialogResult = MessageBox.Show("ลบข้อมูลสำเร็จ", p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("ลบข้อมูลสำเร็จ", p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 ' On failure the message is the DatabaseError text of the exception object that
                 ' was passed to DeleteDb_Data.
                 MessageBox.Show(_wtelException.DatabaseError, p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
-            Dim dr As DialogResult = MessageBox.Show("กรุณาเลือกรายการที่ต้องการลบ", p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("กรุณาเลือกรายการที่ต้องการลบ", p_MsgTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
     End Sub

@@ -144,7 +144,7 @@ Public Class frm_DetailswrtCompanies
                 Else
                     frmWait.Close()
                     Application.DoEvents()
-                    Dim msg As DialogResult = MessageBox.Show(MsgErrObj.DatabaseError, gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(MsgErrObj.DatabaseError, gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
                 oBLLGeneralInfo = Nothing
                 frmWait.Dispose()
@@ -161,7 +161,7 @@ Public Class frm_DetailswrtCompanies
             Else
                 frmWait.Close()
                 Application.DoEvents()
-                Dim msg As DialogResult = MessageBox.Show(MsgErrObj.DatabaseError, gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(MsgErrObj.DatabaseError, gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -176,46 +176,46 @@ Public Class frm_DetailswrtCompanies
             MessageBox.Show("Please Enter Fixed Asset", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_Fixed_Assets.Focus()
         ElseIf Me.txt_inventories.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Inventories", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Inventories", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_inventories.Focus()
         ElseIf Me.txt_loan_gvn_tkn_com.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Loan give take in company", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Loan give take in company", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_loan_gvn_tkn_com.Focus()
         ElseIf Me.txt_sec_301.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Sec.301", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Sec.301", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_sec_301.Focus()
         ElseIf Me.txt_accpt_public_dep.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Any public deposit", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Any public deposit", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_accpt_public_dep.Focus()
         ElseIf Me.txt_maint_cost_rcrd.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Maintain Cost Records", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Maintain Cost Records", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_maint_cost_rcrd.Focus()
         ElseIf Me.txt_statutory_dues.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Statutory Dues", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Statutory Dues", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_statutory_dues.Focus()
         ElseIf Me.txt_end_use_borrwd_fund.SelectedIndex = 0 Then
             MessageBox.Show("Please Enter End Use Of Borrowed Funds", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_end_use_borrwd_fund.Focus()
         ElseIf Me.txt_spl_sttue_chit_fund_comp.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Special Statutue Chit Fund company ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Special Statutue Chit Fund company ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_spl_sttue_chit_fund_comp.Focus()
         ElseIf Me.txt_nidhi_benefit_fund_spl_aspect.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Nidhi's benefit fund's special aspect ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Nidhi's benefit fund's special aspect ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_nidhi_benefit_fund_spl_aspect.Focus()
         ElseIf Me.txt_FinComp_spl_aspect.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Special Aspect Of Finance Comapany", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Special Aspect Of Finance Comapany", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_FinComp_spl_aspect.Focus()
         ElseIf Me.txt_term_loan.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter if term loan is not utilize for which purpose", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter if term loan is not utilize for which purpose", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_term_loan.Focus()
         ElseIf Me.txt_prefer_allotments.SelectedIndex = 0 Then
             MessageBox.Show("Please Enter Preferential allotment of shares satisfied", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_prefer_allotments.Focus()
         ElseIf Me.txt_disclr_end_use_funds.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Disclosure of end use of short term funds", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Disclosure of end use of short term funds", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim blnFocus As Boolean = Me.txt_disclr_end_use_funds.Focus()
         ElseIf Me.txt_others.SelectedIndex = 0 Then
-            Dim msg As DialogResult = MessageBox.Show("Please Enter Others ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Enter Others ", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_others.Focus()
         Else
             RetVal = True
@@ -252,7 +252,7 @@ Public Class frm_DetailswrtCompanies
             FillDetails()
             frmWait.Close()
             Application.DoEvents()
-            Dim msg As DialogResult = MessageBox.Show("Saved Sucessfully", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Saved Sucessfully", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             frmWait.Close()
             Application.DoEvents()
@@ -467,7 +467,7 @@ Public Class frm_DetailswrtCompanies
         If oBLLAuditorcomment.DeleteRec(mFrmtype, gRoc) Then
             oBLLAuditorcomment = Nothing
             frmWait.Close()
-            Dim msg As DialogResult = MessageBox.Show("Records deleted successfully!", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Records deleted successfully!", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             frmWait.Close()
             MessageBox.Show(MsgErrObj.DatabaseError, gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Error)

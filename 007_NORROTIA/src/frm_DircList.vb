@@ -108,13 +108,13 @@ Public Class frm_DircList
         ' A return above zero counts as success, and err carries the database error text for the
         ' failure message.
         If objtoken_bll.UpdateLinkDINDetails(m_certificate_no, LinkDIN, m_companyId, DIRECTOR_NAME, DESIGNATION, err) > 0 Then
-            Dim x As DialogResult = MessageBox.Show(" Details Updated Successfully", STR__APPLICATIONNAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(" Details Updated Successfully", STR__APPLICATIONNAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Set before Close so the FormClosing handler sees it and refreshes the details
             ' screen.
             m_selectedOption = True
             Me.Close()
         Else
-            Dim x As DialogResult = MessageBox.Show("Failed to updated details " & err.DatabaseError & ".", STR__APPLICATIONNAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Failed to updated details " & err.DatabaseError & ".", STR__APPLICATIONNAME, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub

@@ -142,7 +142,7 @@ Public Class frm_EquityShareBreakup
         ' a blank total stops the save and moves focus to the total.
         If Val(txt_frmTotal.Text) <> 100 Then
             is_data = False
-            Dim msg As DialogResult = MessageBox.Show("Total of the equity share breakup must be 100.", _
+            MessageBox.Show("Total of the equity share breakup must be 100.", _
             MessageCaption, MessageBoxButtons.OK, _
             MessageBoxIcon.Exclamation)
             Dim bln_focuswork As Boolean = txt_frmTotal.Focus()
@@ -180,12 +180,12 @@ Public Class frm_EquityShareBreakup
 
                 frmwait.Close()
                 Application.DoEvents()
-                Dim msg As DialogResult = MessageBox.Show("Data saved successfully.", MessageCaption, _
+                MessageBox.Show("Data saved successfully.", MessageCaption, _
                      MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 frmwait.Close()
                 Application.DoEvents()
-                Dim msg As DialogResult = MessageBox.Show(WebTextException.DatabaseError, _
+                MessageBox.Show(WebTextException.DatabaseError, _
                                                              MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             eq_bll = Nothing

@@ -177,9 +177,9 @@ Public Class frm_Form8_NewOrUpdate
                             loadgrid()
                             wfrmWait.Close()
                             System.Windows.Forms.Application.DoEvents()
-                            Dim dResult As System.Windows.Forms.DialogResult = MessageBox.Show(UtilMod.DELETE_ITEM_SUCCESS, UtilMod.G_str_AppName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            MessageBox.Show(UtilMod.DELETE_ITEM_SUCCESS, UtilMod.G_str_AppName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Else
-                            Dim dResult As System.Windows.Forms.DialogResult = MessageBox.Show(UtilMod.DELETE_ITEM_FAILED, UtilMod.G_str_AppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(UtilMod.DELETE_ITEM_FAILED, UtilMod.G_str_AppName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                     ' Reached after either answer to the prompt, so the wait window is disposed on

@@ -229,9 +229,9 @@ Public Class frm_FormGNL2_NewOrUpdate
                             xwait.Close()
                             Application.DoEvents()
 
-                            Dim monRpbox As DialogResult = MessageBox.Show("Opération effectuée avec succès ! ", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("Opération effectuée avec succès ! ", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
-                            Dim monRpbox As DialogResult = MessageBox.Show("Erreur lors de la validation des données !", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Erreur lors de la validation des données !", vg_MsgBoxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                     xwait.Dispose()

@@ -378,27 +378,27 @@ Public Class frm_FormGNL3
                 hj = Me.lvw_KMPCharged.Focus()
 
             ElseIf (Not Me.dtp_DateOfBoardReso.Checked) Then
-                Dim Res As DialogResult = MessageBox.Show(A.k.sj(399070), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(A.k.sj(399070), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Dim hj As Boolean
                 hj = Me.dtp_DateOfBoardReso.Focus()
 
             ElseIf (Me.txt_ResoNo.Text.Trim.Length = A.j.re(139332)) Then
-                Dim Res As DialogResult = MessageBox.Show(A.k.sj(270708), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(A.k.sj(270708), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Dim hj As Boolean
                 hj = Me.txt_ResoNo.Focus()
 
             ElseIf (Not Me.dtp_Dated.Checked) Then
-                Dim Res As DialogResult = MessageBox.Show(A.k.sj(399157), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(A.k.sj(399157), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Dim hj As Boolean
                 hj = Me.dtp_Dated.Focus()
 
             ElseIf (Me.cmb_DigiSignBy.Text.Trim.Length = A.j.re(139352)) Then
-                Dim Res As DialogResult = MessageBox.Show(A.k.sj(255781), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(A.k.sj(255781), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Dim hj As Boolean
                 hj = Me.cmb_DigiSignBy.Focus()
 
             ElseIf (Me.cmb_CertifiedBy.Text.Trim.Length = A.j.re(139364)) Then
-                Dim Res As DialogResult = MessageBox.Show(A.k.sj(270892), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(A.k.sj(270892), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Dim hj As Boolean
                 hj = Me.cmb_CertifiedBy.Focus()
             Else
@@ -445,7 +445,7 @@ Public Class frm_FormGNL3
 
             ' The message text comes from the exception object passed to Insert, which holds the
             ' database error for this failed insert.
-            Dim Res As DialogResult = MessageBox.Show(we.DatabaseError, A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            MessageBox.Show(we.DatabaseError, A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End If
         bll = Nothing
 
@@ -959,7 +959,7 @@ Public Class frm_FormGNL3
             End If
             fs = Nothing
         Else
-            Dim Res As DialogResult = MessageBox.Show(A.k.sj(272514), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(A.k.sj(272514), A.dy.vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
 
     End Sub
@@ -1005,7 +1005,7 @@ Public Class frm_FormGNL3
 
 
                     frm.Sendoption(CInt(Val(Me.lvw_KMPCharged.SelectedItems(A.j.re(139832)).SubItems(A.j.re(139836)).Text)), Me.lvw_KMPCharged.SelectedItems(A.j.re(139840)).Index, IIf(Val(Me.lvw_KMPCharged.SelectedItems(A.j.re(139844)).SubItems(A.j.re(139848)).Text) > A.j.aaos(139852), A.j.re(139860) <> 0, A.j.re(139864) <> 0), Me.ar_intFS_ID, CInt(Val(Me.lvw_KMPCharged.SelectedItems(A.j.re(139868)).SubItems(A.j.re(139872)).Text)))
-                    Dim Res As DialogResult = frm.ShowDialog()
+                    frm.ShowDialog()
                     frm = Nothing
                 End If
             End If
@@ -1081,11 +1081,11 @@ Public Class frm_FormGNL3
                     If (A.ea.vxv(e.Item.SubItems(A.j.re(139956)).Text, A.k.sj(220912)) = A.j.re(139960)) Then
                         blnPrsntAddrsSame = A.j.re(139968) <> 0
                         frm.Sendoption(A.j.re(139972), e.Item.Index, blnPrsntAddrsSame, ar_intFS_ID, CInt(A.ea.vxv(e.Item.SubItems(A.j.re(139976)).Text, A.k.sj(244543))))
-                        Dim Res As DialogResult = frm.ShowDialog()
+                        frm.ShowDialog()
                     Else
                         blnPrsntAddrsSame = A.j.re(139980) <> 0
                         frm.Sendoption(CInt(A.ea.vxv(e.Item.SubItems(A.j.re(139984)).Text, A.k.sj(244543))), e.Item.Index, blnPrsntAddrsSame, ar_intFS_ID, CInt(A.ea.vxv(e.Item.SubItems(A.j.re(139988)).Text, A.k.sj(244543))))
-                        Dim Res As DialogResult = frm.ShowDialog()
+                        frm.ShowDialog()
                     End If
                 Else
 

@@ -136,7 +136,7 @@ Public Class frm_FormGNL3_NewOrUpdate
             m_frm_wait.Dispose()
             System.Windows.Forms.Application.DoEvents()
         Else
-            Dim dRes As DialogResult = MessageBox.Show(STR_SELECT_AT_LEAST_ONE_ROW_FISCAL_YEAR, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(STR_SELECT_AT_LEAST_ONE_ROW_FISCAL_YEAR, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             m_frm_wait.Dispose()
             System.Windows.Forms.Application.DoEvents()
             ' With no selection, the form comes back after the warning so the user can pick a row.
@@ -203,9 +203,9 @@ Public Class frm_FormGNL3_NewOrUpdate
                             Aue_LoadData_2()
                             m_frm_wait.Close()
                             System.Windows.Forms.Application.DoEvents()
-                            Dim dRes As DialogResult = MessageBox.Show(STR_FISCALYEAR_DELETE_SUCCESSFULLY, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show(STR_FISCALYEAR_DELETE_SUCCESSFULLY, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
-                            Dim dRes As DialogResult = MessageBox.Show(STR_FISCALYEAR_CAN_NOT_DELETE, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(STR_FISCALYEAR_CAN_NOT_DELETE, registrationMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                     m_frm_wait.Dispose()

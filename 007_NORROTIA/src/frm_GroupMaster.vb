@@ -73,7 +73,7 @@ Public Class frm_GroupMaster
         ' IsDatavalid returns True when the name already exists, so True stops the insert. Only
         ' this insert path checks for duplicates; UpdateData does not.
         If IsDatavalid() = True Then
-            Dim Ans As System.Windows.Forms.DialogResult = MessageBox.Show("This Group Name Already Exists ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("This Group Name Already Exists ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
@@ -111,10 +111,10 @@ Public Class frm_GroupMaster
         ' On failure the fields are kept so the user can correct them and retry.
         If GMaster_BLL.Insert_GMaster(Except) Then
             Form_ClearEvent()
-            Dim ans As System.Windows.Forms.DialogResult = MessageBox.Show("Company Information Saved Successfully ", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Company Information Saved Successfully ", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Call FillGroupList()
         Else
-            Dim ans As System.Windows.Forms.DialogResult = MessageBox.Show("Error Found . Data Not Saved Properly.Please Contact Administator", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error Found . Data Not Saved Properly.Please Contact Administator", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
@@ -195,14 +195,14 @@ Public Class frm_GroupMaster
 
         If GMaster_BLL.GroupMaster_Update(Except) Then
             Form_ClearEvent()
-            Dim ans As System.Windows.Forms.DialogResult = MessageBox.Show("Company Information Updated Successfully ", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Company Information Updated Successfully ", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Call FillGroupList()
             ' Returns the form to insert mode only after a successful update.
             Me.btnSave.Text = "&Save"
             mGroupId = 0
         Else
-            Dim ans As System.Windows.Forms.DialogResult = MessageBox.Show("Error Found . Data Not Saved Properly.Please Contact Administator", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error Found . Data Not Saved Properly.Please Contact Administator", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Public Class frm_GroupMaster
         If String.IsNullOrEmpty(txt_GroupName.Text.Trim) Then
 
             RetVal = False
-            Dim Ans As System.Windows.Forms.DialogResult = MessageBox.Show("Please Fill the Group Name ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Fill the Group Name ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_GroupName.Focus()
             Exit Function
 
@@ -298,7 +298,7 @@ Public Class frm_GroupMaster
         If Me.cmb_State.SelectedIndex < 0 Then
 
             RetVal = False
-            Dim Ans As System.Windows.Forms.DialogResult = MessageBox.Show("Please Select the State  ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please Select the State  ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             cmb_State.Focus()
             Exit Function
 
@@ -311,7 +311,7 @@ Public Class frm_GroupMaster
 
             If txt_PinCode.Text.Trim.Length <> 6 Then
                 RetVal = False
-                Dim Ans As System.Windows.Forms.DialogResult = MessageBox.Show("Please Fill the PinCodes in 6 Digits ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Please Fill the PinCodes in 6 Digits ..", GlobalVariables.gv_ProjectName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txt_PinCode.Focus()
                 Exit Function
             End If

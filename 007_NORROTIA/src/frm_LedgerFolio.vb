@@ -1412,7 +1412,7 @@ Public Class frm_LedgerFolio
         Dim selectformfrm As New Frm_split
         selectformfrm.SendOption(CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo6).Value), CDbl(grd_LedgerFolio.Rows(Slno).Cells(GvColNo3).Value), SlnoFromDB, CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo5).Value), AuthId, ShareallotID, CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo6).Tag), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo2).Value), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo3).Value), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo5).Value))
 
-        Dim dsform As DialogResult = selectformfrm.ShowDialog
+        selectformfrm.ShowDialog
         ' Only a saved split reloads the ledger and the grid.
         If selectformfrm.Issaved = True Then
             LoadSLF()
@@ -1441,7 +1441,7 @@ Public Class frm_LedgerFolio
         Dim selectconform As New Frm_Cos
         selectconform.SendOption(CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo6).Value), CDbl(grd_LedgerFolio.Rows(Slno).Cells(GvColNo3).Value), CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo5).Value), CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo1).Value), AuthId, ShareallotID, CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo6).Tag), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo2).Value), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo3).Value), CStr(grd_LedgerFolio.Rows(Slno).Cells(GvColNo5).Value), CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo3).Tag), alltotno, CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo7).Tag), CInt(grd_LedgerFolio.Rows(Slno).Cells(GvColNo6).Tag))
 
-        Dim dsform As DialogResult = selectconform.ShowDialog
+        selectconform.ShowDialog
         If selectconform.Issaved = True Then
             LoadSLF()
             LoadData(AuthCapitalMasID)

@@ -247,12 +247,12 @@ Public Class frm_Minutes
                 Fill_Listview()
                 Me._frm_Wait.Close()
                 Application.DoEvents()
-                Dim resultButton As DialogResult = MessageBox.Show(err_01_SavedCompleted, TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(err_01_SavedCompleted, TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             Me._frm_Wait.Close()
             Application.DoEvents()
-            Dim resultButton As DialogResult = MessageBox.Show(_BrasatiaException.DatabaseError, TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(_BrasatiaException.DatabaseError, TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
 
@@ -272,19 +272,19 @@ Public Class frm_Minutes
 
         If Me.txt_Name.Text.Trim.Length = 0 Then
             ReturnValue = False
-            Dim resultButton As DialogResult = MessageBox.Show("Please insert minutes data in [Minute Name].", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please insert minutes data in [Minute Name].", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_Name.Focus()
         ElseIf _IsDuplicateValidate() = True Then
             ReturnValue = False
-            Dim resultButton As DialogResult = MessageBox.Show("[Minute Name] is duplicate data.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("[Minute Name] is duplicate data.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_Name.Focus()
         ElseIf Me.cmb_Temptype.Text.Trim.Length = 0 Then
             ReturnValue = False
-            Dim resultButton As DialogResult = MessageBox.Show("Please select minute in [Type Of Minute].", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please select minute in [Type Of Minute].", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.cmb_Temptype.Focus()
         ElseIf Me.dtp_minutedate.Checked = False Then
             ReturnValue = False
-            Dim resultButton As DialogResult = MessageBox.Show("Please check your minute date if you want insert minute date", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please check your minute date if you want insert minute date", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.dtp_minutedate.Focus()
         End If
 
@@ -471,7 +471,7 @@ Public Class frm_Minutes
                     Fill_Listview()
                     Me._frm_Wait.Close()
                     Application.DoEvents()
-                    Dim resultButton As DialogResult = MessageBox.Show("Deleting minutes completed.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Deleting minutes completed.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     Me._frm_Wait.Close()
                     Application.DoEvents()
@@ -482,7 +482,7 @@ Public Class frm_Minutes
                 Application.DoEvents()
             End If
         Else
-            Dim resultButton As DialogResult = MessageBox.Show("Please select procedure from list.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please select procedure from list.", TITLE_MESSAGE, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 

@@ -52,10 +52,10 @@ Public Class frm_NewTempMast
                 Me.Close()
 
             Else
-                Dim result As DialogResult = MessageBox.Show(oException.DatabaseError, Application.BrasatiaXBRL, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(oException.DatabaseError, Application.BrasatiaXBRL, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
-            Dim result As DialogResult = MessageBox.Show("Please enter the Template Name", Application.BrasatiaXBRL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("Please enter the Template Name", Application.BrasatiaXBRL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             Dim tempb As Boolean = txt_Name.Focus()
 

@@ -343,7 +343,7 @@ Public Class frm_Panelleft
                         ' because AfterSelect loads nothing for TemplateName nodes.
                         trv_temp.SelectedNode = trv_temp.Nodes(0)
                     Else
-                        Dim Dialog As DialogResult = System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             End If
@@ -741,7 +741,7 @@ Public Class frm_Panelleft
                     LoadTree()
                 Else
                     LoadTree()
-                    Dim Dialog As DialogResult = System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    System.Windows.Forms.MessageBox.Show(errobj.DatabaseError, NODENAME.MSGCAPTION, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
         End If

@@ -1705,9 +1705,9 @@ Public Class frm_PanelleftBM
                             Dim rbl As Boolean = bm_bll.InsertNodeTagDataComp(loadtreeobjError, DbConstring)
 
                             If rbl = True Then
-                                Dim _res As DialogResult = MessageBox.Show("Document Saved !", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show("Document Saved !", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
-                                Dim _res As DialogResult = MessageBox.Show(loadtreeobjError.DatabaseError(), MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(loadtreeobjError.DatabaseError(), MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
                         Else
                             bm_bll.Data_NodeTagData.TagData = DataSetCodec.CompressByte(System.IO.File.ReadAllBytes(Filepath))
@@ -1715,7 +1715,7 @@ Public Class frm_PanelleftBM
                             bm_bll.AddNodeTagData()
                             Dim rbl As Boolean = bm_bll.InsertNodeTagDataComp(loadtreeobjError, DbConstring)
                             If rbl = True Then
-                                Dim _res As DialogResult = MessageBox.Show("Document Saved !", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                MessageBox.Show("Document Saved !", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Else
                                 MessageBox.Show(loadtreeobjError.DatabaseError(), MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
@@ -1725,7 +1725,7 @@ Public Class frm_PanelleftBM
                 End If
             End If
         Else
-            Dim _res As DialogResult = MessageBox.Show("This Action can only perform if you go for New Document", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("This Action can only perform if you go for New Document", MsgboxTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
     ''' <summary>

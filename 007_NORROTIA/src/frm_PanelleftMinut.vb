@@ -346,7 +346,7 @@ Public Class frm_PanelleftMinut
                             Dim bln As Boolean = oWord_BLL.InsertNodeTagData(oExp)
                             If bln = False Then
                                 Me.Cursor = Cursors.Default
-                                Dim dlgErr As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 Exit Sub
                             End If
                         End If
@@ -602,7 +602,7 @@ Public Class frm_PanelleftMinut
 
                             oWord_BLL.AddNodeTagData()
                             If oWord_BLL.InsertNodeTagData(oExp) = False Then
-                                Dim dlgErr As DialogResult = MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                MessageBox.Show(oExp.DatabaseError, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             End If
                         End If
                     End If
@@ -1192,7 +1192,7 @@ EndPreview:
                             wfrmpdf.Dispose()
                         End If
                     Catch ex As Exception
-                        Dim dlgErr As DialogResult = MessageBox.Show(ex.Message, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBox.Show(ex.Message, MessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                 End If
 

@@ -188,9 +188,9 @@ Public Class frm_ResolutionMaster
                     End If
                     LoadResolutionMas()
                     LoadResolution()
-                    Dim res As DialogResult = MessageBox.Show("Save Successful.", gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Save Successful.", gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Case Else
-                    Dim res As DialogResult = MessageBox.Show(WebEx.DatabaseError, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show(WebEx.DatabaseError, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Select
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class frm_ResolutionMaster
         IsValid = True
         If txt_Name.Text.Trim.Length = 0 Then
             IsValid = False
-            Dim res As DialogResult = MessageBox.Show(gc_strMandatoryFieldMsg, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(gc_strMandatoryFieldMsg, gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_Name.Focus()
         Else
             If intResMastertypeId <= 0 Then
@@ -361,7 +361,7 @@ Public Class frm_ResolutionMaster
         Else
             If intResMastertypeIdm = -1 Then
                 IsValidmodify = False
-                Dim res As DialogResult = MessageBox.Show("Choose Restype to Continue.", gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Choose Restype to Continue.", gc_strMessageboxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 txt_Restypem.Focus()
             End If
         End If

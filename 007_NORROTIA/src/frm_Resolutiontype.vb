@@ -96,7 +96,7 @@ Public Class frm_Resolutiontype
                 ' entry and save again in the same mode.
                 FRM_wait.Close()
                 Application.DoEvents()
-                Dim dr_M As DialogResult = MessageBox.Show(OBJ_BrasatiaException.DatabaseError, STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(OBJ_BrasatiaException.DatabaseError, STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             FRM_wait.Dispose()
             Application.DoEvents()
@@ -109,11 +109,11 @@ Public Class frm_Resolutiontype
         ' The name is trimmed before its length is checked, so a name of only spaces counts as
         ' empty.
         If CStr(Me.txt_NodeName.Text.Trim.Length) = 0 Then
-            Dim dr_M As DialogResult = MessageBox.Show("Enter a Resolution Name.", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Enter a Resolution Name.", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.txt_NodeName.Focus()
         Else
             If CheckResolutionType() = True Then
-                Dim dr_M As DialogResult = MessageBox.Show("Resolution already available.", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Resolution already available.", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.txt_NodeName.Focus()
             Else
                 AllfieldsValidation = True
@@ -237,13 +237,13 @@ Public Class frm_Resolutiontype
                     ' next save.
                     btn_Save_Clear()
                     LOADLISTVIEW()
-                    Dim dr_M As DialogResult = MessageBox.Show("Deleted Successfully", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Deleted Successfully", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Dim dr_M As DialogResult = MessageBox.Show(OBJ_BrasatiaException.DatabaseError, STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(OBJ_BrasatiaException.DatabaseError, STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End If
         Else
-            Dim dr_M As DialogResult = MessageBox.Show("Select a record to delete !", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Select a record to delete !", STR_MSGBOXTITLE, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub

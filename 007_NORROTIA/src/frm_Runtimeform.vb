@@ -40,7 +40,7 @@ Public Class frm_Runtimeform
 
                     ' An unchecked picker counts as an unfilled date.
                     If dtp.Checked = False Then
-                        Dim dR As DialogResult = MessageBox.Show("Fill-Up Datevalue", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Fill-Up Datevalue", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Me.is_save = False
                         dtp.Focus()
                         Exit Sub
@@ -83,7 +83,7 @@ Public Class frm_Runtimeform
                     If cmb.Tag <> "lbl_allwid" Then
                         If cmb.Text.Trim.Length = 0 Then
 
-                            Dim dR As DialogResult = MessageBox.Show("Fill-Up Combo", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("Fill-Up Combo", title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Me.is_save = False
                             cmb.Focus()
                             Exit Sub

@@ -317,14 +317,14 @@ Partial Public Class frm_ShareIncreaseDecrease
         Try
 
             If dtp_MeetingDate.Checked = False Then
-                Dim optres As DialogResult = MessageBox.Show(Declaration.EnterMeetingDateStr, toMsgBoxHeader, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                MessageBox.Show(Declaration.EnterMeetingDateStr, toMsgBoxHeader, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 dtp_MeetingDate.Focus()
 
                 Exit Function
             End If
 
             If cmb_ShareValChangeType.SelectedIndex < Declaration.ZeroConst Then
-                Dim optres As DialogResult = MessageBox.Show(Declaration.SharevaltypechangeMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconWarning)
+                MessageBox.Show(Declaration.SharevaltypechangeMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconWarning)
                 cmb_ShareValChangeType.Focus()
                 Exit Function
             End If
@@ -332,7 +332,7 @@ Partial Public Class frm_ShareIncreaseDecrease
             ' Text made only of spaces counts as empty, because it is trimmed before its length is
             ' taken.
             If Len(Trim(txt_IncreaseOrDecreaseVal.Text)) = Declaration.ZeroConst Then
-                Dim optres As DialogResult = MessageBox.Show(Declaration.IncreaseDecreaseMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconWarning)
+                MessageBox.Show(Declaration.IncreaseDecreaseMsg, toMsgBoxHeader, Declaration.MessageBoxButtonOK, Declaration.MessageBoxIconWarning)
                 txt_IncreaseOrDecreaseVal.Focus()
                 Exit Function
             End If

@@ -376,7 +376,7 @@ Public Class frm_TempBookmark
             ' After editing a master, the app returns to the master form.
             Dim resmas As frm_ResolMaster = New frm_ResolMaster
             resmas.SendOption()
-            Dim resultvalue As DialogResult = resmas.ShowDialog
+            resmas.ShowDialog
 
         ElseIf CurrentFormType = enmFromType.Resolution Then
             If frm_mainAC.vsq IsNot Nothing Then
@@ -395,7 +395,7 @@ Public Class frm_TempBookmark
             ' After a resolution, the list form is shown, using ResolutionMaster as its option.
             Dim frmresmas As frm_TempMaslist = New frm_TempMaslist
             frmresmas.SendOption(ResolutionMaster)
-            Dim resultvalue As DialogResult = frmresmas.ShowDialog
+            frmresmas.ShowDialog
 
         End If
         Application.DoEvents()

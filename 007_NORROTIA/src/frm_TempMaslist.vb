@@ -179,7 +179,7 @@ Public Class frm_TempMaslist
                 Me.Close()
             End If
         Else
-            Dim T As DialogResult = MessageBox.Show("กรุณาเลือก Template ที่ต้องการ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("กรุณาเลือก Template ที่ต้องการ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
     ''' <summary>
@@ -280,7 +280,7 @@ Public Class frm_TempMaslist
                         Me.Close()
                     End If
                 Else
-                    Dim T As DialogResult = MessageBox.Show("บันทึกแก้ไขสำเร็จ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("บันทึกแก้ไขสำเร็จ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 m_frm_wait.Close()
@@ -299,7 +299,7 @@ Public Class frm_TempMaslist
     Private Function CheckF() As Boolean
         Dim ch As Boolean = True
         If txt_Name.Text.Trim.Length = 0 Then
-            Dim T As DialogResult = MessageBox.Show("กรุณาเพิ่มCode Template", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("กรุณาเพิ่มCode Template", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
             txt_Name.Focus()
             ch = False
         ElseIf CheckNameEdit() Then
@@ -307,7 +307,7 @@ Public Class frm_TempMaslist
             txt_Name.Focus()
             ch = False
         ElseIf cmb_type.SelectedIndex < 0 Then
-            Dim T As DialogResult = MessageBox.Show("กรุณาเลือกประเภท", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("กรุณาเลือกประเภท", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
             cmb_type.Focus()
             ch = False
         End If
@@ -386,7 +386,7 @@ Public Class frm_TempMaslist
             cmb_type.Text = lvw_templist.SelectedItems.Item(0).SubItems(2).Text.Trim
             btn_add.Text = "Edit"
         Else
-            Dim T As DialogResult = MessageBox.Show("กรุณาเลือกต้องการแก้ไข", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("กรุณาเลือกต้องการแก้ไข", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
@@ -405,18 +405,18 @@ Public Class frm_TempMaslist
                     lvw_tempSHOW()
                     m_frm_wait.Close()
                     Application.DoEvents()
-                    Dim T As DialogResult = MessageBox.Show("ลบข้อมูลสำเร็จ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("ลบข้อมูลสำเร็จ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     m_frm_wait.Close()
                     Application.DoEvents()
-                    Dim T As DialogResult = MessageBox.Show("เนื่องจากมีการใช้งานข้อมูลนี้ อยู่ในระบบ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("เนื่องจากมีการใช้งานข้อมูลนี้ อยู่ในระบบ", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 m_frm_wait.Dispose()
                 Application.DoEvents()
 
             End If
         Else
-            Dim T As DialogResult = MessageBox.Show("กรุณาเลือกต้องการลบข้อมูล", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("กรุณาเลือกต้องการลบข้อมูล", M.ShowMessage, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 

@@ -156,7 +156,7 @@ Public Class frm_Validationsumlist
                         Me.Close()
                         Application.DoEvents()
                         Dim frmsel As New frm_selectFormat
-                        Dim res As DialogResult = frmsel.ShowDialog()
+                        frmsel.ShowDialog()
                         frmsel = Nothing
                     Case "Share Capital"
                         Me.Close()
@@ -221,7 +221,7 @@ Public Class frm_Validationsumlist
                         Me.Close()
                         Application.DoEvents()
                         Dim frmDes As New Frm_Designationmas
-                        Dim res As DialogResult = frmDes.ShowDialog()
+                        frmDes.ShowDialog()
                         frmDes = Nothing
                     Case "Director's Master"
                         Me.Close()
@@ -292,7 +292,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(1)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 ' If the user leaves the details dialog without saving, the method
                                 ' exits without opening the tagging screen. This list was already
                                 ' closed above, so neither window is left on screen.
@@ -316,7 +316,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(2)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 If frmAutoFilDetaill.IsCloseWithoutSaving = True Then
                                     frmAutoFilDetaill = Nothing
                                     Exit Sub
@@ -380,7 +380,7 @@ Public Class frm_Validationsumlist
                         Close()
                         Application.DoEvents()
                         Dim frmsel As New frm_selectFormat
-                        Dim res As DialogResult = frmsel.ShowDialog()
+                        frmsel.ShowDialog()
                         frmsel = Nothing
                     Case "Details w.r.t Companies"
                         Close()
@@ -462,7 +462,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(3)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 If frmAutoFilDetaill.IsCloseWithoutSaving = True Then
                                     frmAutoFilDetaill = Nothing
                                     Exit Sub
@@ -480,7 +480,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(4)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 If frmAutoFilDetaill.IsCloseWithoutSaving = True Then
                                     frmAutoFilDetaill = Nothing
                                     Exit Sub
@@ -514,7 +514,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(5)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 If frmAutoFilDetaill.IsCloseWithoutSaving = True Then
                                     frmAutoFilDetaill = Nothing
                                     Exit Sub
@@ -532,7 +532,7 @@ Public Class frm_Validationsumlist
                             If recExists = False Then
                                 Dim frmAutoFilDetaill As New Frm_AutoFilDetaill
                                 frmAutoFilDetaill.SendOption(6)
-                                Dim res As DialogResult = frmAutoFilDetaill.ShowDialog()
+                                frmAutoFilDetaill.ShowDialog()
                                 If frmAutoFilDetaill.IsCloseWithoutSaving = True Then
                                     frmAutoFilDetaill = Nothing
                                     Exit Sub

@@ -83,7 +83,7 @@ Public Class frm_Vedio
                     AxWindowsMediaPlayer1.stretchToFit = False
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                 Else
-                    Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                    MessageBox.Show("File Not Found")
                 End If
             Catch ex As Exception
 
@@ -96,7 +96,7 @@ Public Class frm_Vedio
                     AxWindowsMediaPlayer1.stretchToFit = False
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                 Else
-                    Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                    MessageBox.Show("File Not Found")
                 End If
             Catch ex As Exception
 
@@ -150,7 +150,7 @@ Public Class frm_Vedio
             If (IO.File.Exists(Application.StartupPath & "\Vedio\Mm\General.pdf")) Then
                 System.Diagnostics.Process.Start(Application.StartupPath & "\Vedio\Mm\General.pdf")
             Else
-                Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                MessageBox.Show("File Not Found")
             End If
         Catch ex As Exception
 
@@ -166,7 +166,7 @@ Public Class frm_Vedio
                 AxWindowsMediaPlayer1.stretchToFit = False
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
             Else
-                Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                MessageBox.Show("File Not Found")
             End If
         Catch ex As Exception
 
@@ -181,7 +181,7 @@ Public Class frm_Vedio
                 AxWindowsMediaPlayer1.stretchToFit = False
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
             Else
-                Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                MessageBox.Show("File Not Found")
             End If
         Catch ex As Exception
 
@@ -198,7 +198,7 @@ Public Class frm_Vedio
             If (IO.File.Exists(Application.StartupPath & "\HelpFile\ApplicationForm.pdf")) Then
                 System.Diagnostics.Process.Start(Application.StartupPath & "\HelpFile\ApplicationForm.pdf")
             Else
-                Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                MessageBox.Show("File Not Found")
             End If
         Catch ex As Exception
 
@@ -216,7 +216,7 @@ Public Class frm_Vedio
                 AxWindowsMediaPlayer1.stretchToFit = False
                 AxWindowsMediaPlayer1.Ctlcontrols.play()
             Else
-                Dim rslt As DialogResult = MessageBox.Show("File Not Found")
+                MessageBox.Show("File Not Found")
             End If
         Catch ex As Exception
 

@@ -129,7 +129,7 @@ Public Class frm_ViewSummary
                     ' succeeds; any exception is shown as a message and the form stays open.
                     fillform(m_pdfTemplatePath, sfd.FileName, path)
                     If (DisplaySummaryDetail) Then
-                        Dim dr As DialogResult = MessageBox.Show("Do you want to View Summary Details of XBRL Generation?")
+                        MessageBox.Show("Do you want to View Summary Details of XBRL Generation?")
                     End If
                     Process.Start(sfd.FileName)
                     Me.Close()
@@ -139,7 +139,7 @@ Public Class frm_ViewSummary
             End If
         Else
             Dim objFrmDMO As New frm_demoform
-            Dim dr As DialogResult = objFrmDMO.ShowDialog
+            objFrmDMO.ShowDialog
             objFrmDMO = Nothing
         End If
 
@@ -362,7 +362,7 @@ Public Class frm_ViewSummary
                 savetree.SaveRtf(System.Windows.Forms.Application.StartupPath & "\SummaryReport.rtf")
                 Process.Start(System.Windows.Forms.Application.StartupPath & "\SummaryReport.rtf")
             Catch ex As Exception
-                Dim dr As DialogResult = MessageBox.Show("The Summary Report is Open,Cannot Override")
+                MessageBox.Show("The Summary Report is Open,Cannot Override")
             End Try
         Catch ex As Exception
             ' Reached only if the inner Catch itself throws.

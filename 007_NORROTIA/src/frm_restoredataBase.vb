@@ -260,13 +260,13 @@ Public Class frm_restoredataBase
                                                 If _OB_Backup_Restore_DA.UpdateDatabase_Assessee(NewID) > 0 Then
                                                     Dim bln_stat As Boolean = _OB_Backup_Restore_DA.InsertDbAssesse(VhBrasatiaException)
                                                     If bln_stat = False Then
-                                                        Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                        MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                                         Exit Function
                                                     End If
                                                 End If
                                                 _OB_Backup_Restore_DA = Nothing
                                             Else
-                                                Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                                 Exit Function
                                             End If
 
@@ -276,7 +276,7 @@ Public Class frm_restoredataBase
                                         End If
 
                                     Else
-                                        Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                        MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                         Exit Function
                                     End If
 
@@ -343,27 +343,27 @@ Public Class frm_restoredataBase
                                                     _OB_Backup_Restore_DA = Nothing
                                                     If bln_stat = False Then
 
-                                                        Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                        MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                                         Exit Function
                                                     End If
 
                                                 Else
-                                                    Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                    MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                                     Exit Function
                                                 End If
 
                                             Else
-                                                Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                                 Exit Function
                                             End If
 
                                         Else
-                                            Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                            MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                             Exit Function
                                         End If
 
                                     Else
-                                        Dim msg As DialogResult = MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                        MessageBox.Show("The data can't be restore ", MessagePrompt, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                         Exit Function
 
                                     End If
@@ -477,7 +477,7 @@ Public Class frm_restoredataBase
                 ' Restore_Company.zip already exists.
                 File.Copy(VhPath, Application.StartupPath + "\Restore_Company.zip", True)
             Catch e As Exception
-                Dim msg As DialogResult = MessageBox.Show(e.Message)
+                MessageBox.Show(e.Message)
             End Try
 
             Dim _zip As New ClsZip32()
