@@ -831,7 +831,7 @@ Public Class Frm_appAuditor
             savefiledlg.Title = "Save Report"
             savefiledlg.Filter = "Word Files (*.rtf)|*.rtf"
             savefiledlg.FileName = "Auditor_Report.rtf"
-            If savefiledlg.ShowDialog = 1 Then
+            If savefiledlg.ShowDialog = DialogResult.OK Then
 
                 Try
 
@@ -848,7 +848,7 @@ Public Class Frm_appAuditor
             savefiledlg.Title = "Save Report"
             savefiledlg.Filter = "Pdf Files (*.pdf)|*.pdf"
             savefiledlg.FileName = "Auditor_Report.pdf"
-            If savefiledlg.ShowDialog = 1 Then
+            If savefiledlg.ShowDialog = DialogResult.OK Then
 
                 Try
                     ' Unsigned PDF: ConvertWordToPdf writes the chosen file directly.
