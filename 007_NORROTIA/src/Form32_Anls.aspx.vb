@@ -448,7 +448,7 @@ Partial Public Class frm_Form32
                 End If
             Else
                 Dim frm_demoform_obj As New frm_demoform
-                frm_demoform_obj.ShowDialog()
+                Dim r As System.Windows.Forms.DialogResult = frm_demoform_obj.ShowDialog()
                 frm_demoform_obj = Nothing
             End If
         Else

@@ -633,7 +633,7 @@ Public Class frm_FORM66
                 File.Delete(XmlPath)
             Else ' show demo form
                 Dim frmdemoform As New frm_demoform
-                frmdemoform.ShowDialog
+                Dim ddr As DialogResult = frmdemoform.ShowDialog
                 frmdemoform = Nothing
             End If
 

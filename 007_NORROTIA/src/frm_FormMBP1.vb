@@ -523,7 +523,7 @@ Public Class frm_FormMBP1
                 End If
             Else
                 Dim _demo As New frm_demoform
-                _demo.ShowDialog()
+                Dim dr As DialogResult = _demo.ShowDialog()
                 _demo = Nothing
             End If
             wait.Dispose()
