@@ -539,7 +539,7 @@ Public Class frm_CurrPreTaxComparison
     Private Sub trv_Presentation_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles trv_Presentation.CellMouseLeave
         ' Hides the balloon on the form window, the same window PopupBalloon shows it on, so
         ' leaving any cell clears it.
-        TTip.Hide(CType(Me, IWin32Window))
+        TTip.Hide(Me)
     End Sub
 
     Private Sub ViewDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewDetailsToolStripMenuItem.Click
