@@ -25,7 +25,7 @@ Imports System.ComponentModel
 Partial Public Class frm_Form5
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Keeps three DataSets and a string as form state, runs clr when the form is constructed,
+    ''' Keeps three DataSets and a string as form state, runs InitializeComponent when the form is constructed,
     ''' and on disposal releases the bvo container before the base Form cleans up.
     ''' </summary>
     Dim bvo As System.ComponentModel.IContainer
@@ -35,8 +35,8 @@ Partial Public Class frm_Form5
     Dim clq As New DataSet
 
     Public Sub New()
-        ' Calling clr is the constructor's only explicit step.
-        clr()
+        ' Calling InitializeComponent is the constructor's only explicit step.
+        InitializeComponent()
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -164,7 +164,7 @@ Partial Class frm_Form5
     Friend WithEvents __n9385514d971afeefb74d9e1a As WebControl.WebTextBox
     Friend WithEvents __n4c989e7b0bdd8d9c81d6e18d As WebControl.WebTextBox
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub clr()
+    Private Sub InitializeComponent()
         Me.SuspendLayout()
         Me.cco = New System.Windows.Forms.DateTimePicker()
         Me.Controls.Add(Me.cco)

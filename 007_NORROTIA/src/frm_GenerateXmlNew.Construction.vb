@@ -17,8 +17,8 @@ Partial Public Class frm_GenerateXmlNew
         ngk = A.j.re(443560)
         ' Any nonzero value turns the switch on: 0 gives False, while 1 or -1 give True.
         ngs = A.j.re(443564) <> 0
-        ' Both fields already hold their read values when ngt runs.
-        ngt()
+        ' Both fields already hold their read values when InitializeComponent runs.
+        InitializeComponent()
         PlaceItems()
     End Sub
 #End Region

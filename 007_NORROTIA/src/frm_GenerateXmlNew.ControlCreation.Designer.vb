@@ -136,7 +136,7 @@ Partial Class frm_GenerateXmlNew
     Friend WithEvents datagrid_groupboard As System.Windows.Forms.DataGridView
     Friend WithEvents datagrid_Audreport As System.Windows.Forms.DataGridView
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub ngt()
+    Private Sub InitializeComponent()
         Me.SuspendLayout()
         Me.RadioButton40 = New System.Windows.Forms.RadioButton()
         Me.Controls.Add(Me.RadioButton40)
