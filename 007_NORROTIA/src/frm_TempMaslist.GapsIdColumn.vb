@@ -1,5 +1,5 @@
-' Names that the pieces of this class use and no piece declares, written from their callers. They hold
-' table and column names the code hides: plain stand-ins holding "".
+' A name that the pieces of this class use and no piece declares, written from its callers: the id
+' column of the template table that the list reads and the duplicate-name check filters on.
 Partial Public Class frm_TempMaslist
     Private Const COLUMN_ID As String = "ID"
 End Class
