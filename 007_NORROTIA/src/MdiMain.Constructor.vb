@@ -15,7 +15,7 @@ Partial Public Class MdiMain
 
     ''' <summary>
     ''' Startup values are read through lookup calls as field initializers, which run before the
-    ''' constructor body calls phd; two shared crypto providers are created once for all instances,
+    ''' constructor body calls InitializeComponent; two shared crypto providers are created once for all instances,
     ''' and Dispose frees the component container before the base form cleans up.
     ''' </summary>
     Dim pgs As String = A.k.sj(729644)
@@ -26,7 +26,7 @@ Partial Public Class MdiMain
     Dim phc As Boolean = A.j.re(490736) <> 0
 
     Public Sub New()
-        Me.phd()
+        Me.InitializeComponent()
     End Sub
 
     Private Shared tripleDesProvider As New TripleDESCryptoServiceProvider

@@ -7,7 +7,7 @@ Partial Class MdiMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub phd()
+    Private Sub InitializeComponent()
         ' Builds the whole window from scratch: every field below gets a new object, so after a
         ' run all menu, timer and worker references point to fresh instances. The constructor
         ' runs it once. DebuggerStepThrough makes the debugger step over this body instead of into

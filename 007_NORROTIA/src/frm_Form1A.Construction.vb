@@ -13,7 +13,7 @@ Partial Public Class frm_Form1A
 
     ''' <summary>
     ''' The six data sets are created with each form instance, before the constructor body runs, so
-    ''' they already exist when ail is called.
+    ''' they already exist when InitializeComponent is called.
     ''' </summary>
     Dim ahu As New DataSet
     Dim aic As New DataSet
@@ -23,8 +23,8 @@ Partial Public Class frm_Form1A
     Dim aik As New DataSet
 
     Public Sub New()
-        ' The constructor's only step is ail.
-        ail()
+        ' The constructor's only step is InitializeComponent.
+        InitializeComponent()
     End Sub
 
     'Form overrides dispose to clean up the component list.

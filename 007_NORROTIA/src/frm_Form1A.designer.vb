@@ -157,7 +157,7 @@ Partial Class frm_Form1A
     Friend WithEvents btnGenerateXML As System.Windows.Forms.Button
     Friend WithEvents txtsrn As WebControl.WebTextBox
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub ail()
+    Private Sub InitializeComponent()
         Me.SuspendLayout()
         Me.Panel1 = New UIComponents.GradientPanel()
         Me.TabControl5 = New System.Windows.Forms.TabControl()
