@@ -5,7 +5,7 @@ Partial Class RegisterMBP_4
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub ucu()
+    Private Sub InitializeComponent()
         ' The uaj container is handed to both grids and both context menus when they are
         ' constructed, so disposing uaj also disposes those components.
         Me.uaj = New System.ComponentModel.Container

@@ -193,9 +193,3 @@ End Class
 Partial Class frm_Form32
     Private Delegate Sub LoadDataDelegate()
 End Class
-Partial Class frm_Form32
-    ' The designer procedure of this form is bgh.
-    Private Sub InitializeComponent()
-        bgh()
-    End Sub
-End Class

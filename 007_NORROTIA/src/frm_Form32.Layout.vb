@@ -5,7 +5,7 @@ Partial Class frm_Form32
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub bgh()
+    Private Sub InitializeComponent()
         ' The components container must exist before the two grids are built, because both grid
         ' constructors take it as an argument. Nothing in this method reads a value back from any
         ' control. It only creates controls, sets their properties and parents them, so the order
