@@ -119,7 +119,7 @@ Public Class Form23_DALC
                 If Not aList_Reso_DeletedID Is Nothing Then
                     If aList_Reso_DeletedID.Count > 0 Then
                         For inti = 0 To aList_Reso_DeletedID.Count - 1 Step 1
-                            sqlstr = "Update " & Form23_ResoAgreement_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And Data_Form23_ID = " & sqlstr_D & " and Deleted <> true"
+                            sqlstr = "Update " & Form23_ResoAgreement_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And FlagN1 = " & Data_Form23_ID & " and Deleted <> true"
                             com.CommandType = CommandType.Text
                             com.CommandText = sqlstr.ToString
                             com.Parameters.Clear()
@@ -137,7 +137,7 @@ Public Class Form23_DALC
                 If Not aList_Agreement_DeletedID Is Nothing Then
                     If aList_Agreement_DeletedID.Count > 0 Then
                         For inti = 0 To aList_Agreement_DeletedID.Count - 1 Step 1
-                            sqlstr_D = "Update " & Form23_ResoAgreement_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And Data_Form23_ID = " & sqlstr_D1 & " and Deleted <> true"
+                            sqlstr_D = "Update " & Form23_ResoAgreement_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And FlagN1 = " & Data_Form23_ID & " and Deleted <> true"
 
                             com.CommandType = CommandType.Text
                             com.CommandText = sqlstr_D.ToString
@@ -151,9 +151,9 @@ Public Class Form23_DALC
                 com = New OleDbCommand
 
                 ' Deleted liquidators arrive as a list of ArrayLists, and each inner list holds
-                ' IDs. Every inner ID gets its own update, limited to rows of Data_Form23_ID,
-                ' which is concatenated into the text as a number rather than passed as a
-                ' parameter.
+                ' IDs. Every inner ID gets its own update, limited to rows whose FlagN1 (the form
+                ' they belong to) is Data_Form23_ID, which is concatenated into the text as a
+                ' number rather than passed as a parameter.
                 If Not arrList_Liqui_DeletedID Is Nothing Then
                     If arrList_Liqui_DeletedID.Count > 0 Then
                         For inti = 0 To arrList_Liqui_DeletedID.Count - 1 Step 1
@@ -162,7 +162,7 @@ Public Class Form23_DALC
                                 ' A fresh command for each ID means the parameter list starts
                                 ' empty, so no Clear is needed here.
                                 com = New OleDbCommand
-                                sqlstr_D = "Update " & Form23_Liquidator_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And Data_Form23_ID = " & Data_Form23_ID & ""
+                                sqlstr_D = "Update " & Form23_Liquidator_TBName & " set " & DeletedSET & " WHERE Deleted <> true and ID = ? And FlagN1 = " & Data_Form23_ID & ""
                                 com.CommandType = CommandType.Text
                                 com.CommandText = sqlstr_D.ToString
                                 com.Parameters.AddWithValue("?", individualArrlist.Item(intj))
