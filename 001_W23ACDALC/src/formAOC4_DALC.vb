@@ -105,6 +105,9 @@ Public Class formAOC4_DALC
                             Exit For
                         End If
                     Next
+                    ' A failed list ends the writing here, so a later list's "OK" cannot hide
+                    ' the failure from the commit in Finally.
+                    If webEx.Message = "Error" Then Exit Try
                     ' Frm_AOC4Ex rows follow the same rule: Id 0 means insert, anything else
                     ' means update.
                     For Each FrmEx In alist_FrmAoc4
@@ -135,6 +138,7 @@ Public Class formAOC4_DALC
                             Exit For
                         End If
                     Next
+                    If webEx.Message = "Error" Then Exit Try
                     ' Aoc4Party rows follow the same insert-or-update rule.
                     For Each Ex In alistAoc4Ex
                         If Ex.Id = 0 Then
@@ -164,8 +168,9 @@ Public Class formAOC4_DALC
                             Exit For
                         End If
                     Next
-                    ' AocPartyTras rows are written last. Unlike the earlier loops, there is
-                    ' no separate Message check at the end of each pass here.
+                    If webEx.Message = "Error" Then Exit Try
+                    ' AocPartyTras rows are written last, with the same check at the end of
+                    ' each pass.
                     For Each Ext In alistAoc4ex1
                         If Ext.Id = 0 Then
                             Comm = New OleDbCommand
@@ -189,6 +194,9 @@ Public Class formAOC4_DALC
                                     Exit For
                                 End If
                             End If
+                        End If
+                        If webEx.Message = "Error" Then
+                            Exit For
                         End If
                     Next
                 End If
