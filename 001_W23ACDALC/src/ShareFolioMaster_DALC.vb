@@ -153,8 +153,8 @@ Partial Public Class ShareAllotment_DALC : Inherits W23ACDALC.BaseDALC
 
 #Region "Add for getting Max and Last recent Application No."
     ''' <summary>
-    ''' Reads the AllotmentNo values for one share category and returns one of them as text, chosen
-    ''' by comparing the numbers GetCtr extracts from their trailing digits. It returns an empty
+    ''' Reads the AllotmentNo values for one share category and returns, as text, the one whose
+    ''' trailing digits give the highest number by GetCtr. It returns an empty
     ''' string when there are no rows or when an error occurs; errors are reported through webex.
     ''' </summary>
     Public Function GetMaxAllotmentNo_FromAllotment(ByVal catId As Integer, ByRef webex As BrasatiaException.BrasatiaException) As String
@@ -166,7 +166,7 @@ Partial Public Class ShareAllotment_DALC : Inherits W23ACDALC.BaseDALC
         Dim strCount As Double = 0
         Try
             hshTableFields = New Dictionary(Of String, String)
-            hshTableFields.Add("SharecaptlList_ShareAllotment", "select AllotmentNo from ShareAllotment where ShareCategoryId=" & catId)
+            hshTableFields.Add("SharecaptlList_ShareAllotment", "select AllotmentNo, ShareCategoryId from ShareAllotment where ShareCategoryId=" & catId)
             Dim ds As DataSet
             ds = GetData(hshTableFields, webex)
             If Not ds Is Nothing Then
@@ -189,6 +189,7 @@ Partial Public Class ShareAllotment_DALC : Inherits W23ACDALC.BaseDALC
                                 End If
                                 If strCount > maxCount Then
                                     maxNo = strNo
+                                    maxCount = strCount
                                 End If
                                 strNo = ""
                                 strCount = 0.0
