@@ -34,12 +34,15 @@ Partial Public Class ShareLedgerFolio_DALC
 #End Region
 
     ''' <summary>
-    ''' The base class receives the same company id, and GetData comes from that base class.
+    ''' The base class receives the same company id, and GetData comes from that base class. The
+    ''' company's ACT.mdb name is registered with ConClass, as SubsidiaryComp_DALC does, so that
+    ''' ReturncurrId and Deletedatafolio can open it.
     ''' </summary>
     Public Sub New(ByVal compId As Integer)
         MyBase.new(compId)
         intComp = compId
         OleDbCn = DatabaseSetup.DBComp & compId & "\ACT.mdb"
+        ConClass.CreateAccessConnection(DatabaseSetup.DBPath, DatabaseSetup.DBPwd, DatabaseSetup.DBCompPwd, OleDbCn)
     End Sub
 
 #Region "&&&&&&&&&&&&&&&&&folio&&&&&&&&&&&&&&&&&&&&&&&&&&&&&"
@@ -458,9 +461,10 @@ Partial Public Class ShareLedgerFolio_DALC
                 If cn.BeginTransaction() Then
                     cmd = New OleDb.OleDbCommand
                     cmd.CommandType = CommandType.Text
-                    cmd.CommandText = "Select @@Identity"
-                    ' CInt of a DBNull result throws, and the Catch turns that into
+                    ' The newest ledger row is read from the table, as GetNewInsertedID reads it;
+                    ' CInt of a DBNull result (an empty table) throws, and the Catch turns that into
                     ' ExceptionMessage and a return of 0.
+                    cmd.CommandText = "Select Max(Id) from ShareLedgerFolio"
                     iNewId = CInt(cn.ExecuteScalar(cmd))
                     li_BrasatiaException.Message = Message.DBSuccessful
                     cmd = Nothing

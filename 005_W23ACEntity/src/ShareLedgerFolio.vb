@@ -26,8 +26,7 @@ Public Class ShareLedgerFolio
         Me.NoofShareInCertific = ""
         Me.DistinctiveNoFrom = ""
         Me.DistinctiveNoTo = ""
-        ' DateofCertificIssued is a Long, yet position 11 declares it OleDbType.Date. The 0 set
-        ' here is therefore the value offered for that date column until a caller assigns another.
+        ' DateofCertificIssued is a Long date number (yyyyMMdd), bound at position 11 as a number.
         Me.DateofCertificIssued = 0
         Me.Certific_Details = ""
         Me.FlagN1 = 0
@@ -297,7 +296,7 @@ Public Class ShareLedgerFolio
     ''' <summary>
     ''' Returns the boxed value of the column at the inherited Position, which runs 0 to 24. For
     ''' Position = 11, this returns DateofCertificIssued's Long, GetObjName returns
-    ''' AppConst.DateofCertificIssued, and CurrObjOleDataType returns OleDbType.Date. The three
+    ''' AppConst.DateofCertificIssued, and CurrObjOleDataType returns OleDbType.Numeric. The three
     ''' methods must keep identical case numbers.
     ''' </summary>
     Public Overrides Function CurrObjVal() As Object
@@ -451,7 +450,7 @@ Public Class ShareLedgerFolio
             Case 10
                 Return OleDbType.VarChar
             Case 11
-                Return OleDbType.Date
+                Return OleDbType.Numeric
             Case 12
                 Return OleDbType.VarChar
             Case 13
