@@ -24,8 +24,8 @@ Public Class AuditorComment_BLL
     Dim objBrasatiaException As BrasatiaException.BrasatiaException
 
     ''' <summary>
-    ''' Holds the comments waiting for Insert. Nothing here empties it, so entries already sent stay
-    ''' in it and go out again on a later Insert from the same instance.
+    ''' Holds the comments waiting for Insert. A successful Insert empties it, so a later Insert
+    ''' from the same instance sends only the comments added since.
     ''' </summary>
     Dim ListOfAuditorCmt As New ArrayList
 
@@ -57,6 +57,7 @@ Public Class AuditorComment_BLL
             Try
                 ObjDS = New GetRemotClassObject
                 result = ObjDS.AuditorComment_Insert(ListOfAuditorCmt, CompId, webexception)
+                If result Then ListOfAuditorCmt.Clear()
                 Exit Do
 
             Catch login_ex As SocketException
