@@ -278,9 +278,8 @@ namespace WebUtilCs
                 numberofpages = reader.NumberOfPages;
                 reader.Close();
                 GC.Collect();
-                // k steps 1, 3, 5 and so on, so a 5-page file is passed pages 1, 3 and 5, and a
-                // 4-page file pages 1 and 3.
-                for (int k = 1; k <= numberofpages; k = k + 2)
+                // k steps through every page, so a 3-page file is passed pages 1, 2 and 3.
+                for (int k = 1; k <= numberofpages; k = k + 1)
                 {
                     if (k > 1)
                     {
