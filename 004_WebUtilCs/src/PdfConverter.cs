@@ -116,9 +116,9 @@ namespace WebUtilCs {
                                              false,
                                              ref webMissing);
 
-                // wdSaveChanges writes back any change made while the document was open, so
-                // converting can modify the input file.
-                object saveChanges = Microsoft.Office.Interop.Word.WdSaveOptions.wdSaveChanges;
+                // The document is closed without saving, so converting leaves the input file as
+                // it was.
+                object saveChanges = Microsoft.Office.Interop.Word.WdSaveOptions.wdDoNotSaveChanges;
                 webWork.Close(ref saveChanges, ref webMissing, ref webMissing);
 
                 webWork = null;
