@@ -65,9 +65,10 @@ Public Class AddProductGroup
         Dim dr() As DataRow
         Dim drw As DataRow
         Dim lvw As ListViewItem
-        ' The filter key is the position in the combo, not the bound id value. For example, the
-        ' third company after the placeholder has index 3 and lists rows where Flage1=3.
-        cmbval = Me.cmb_ProductGroup.SelectedIndex
+        ' The filter key is the chosen company's id, so saved groups stay with their company when
+        ' the list order changes. While the combo is being bound its value is not an id yet, and
+        ' Val gives 0, the placeholder's id.
+        cmbval = Val(Convert.ToString(Me.cmb_ProductGroup.SelectedValue))
         Me.lvw.Items.Clear()
 
         dr = objds.Tables("tblProduct_master").Select("Flage1=" & cmbval & "")
@@ -119,7 +120,7 @@ Public Class AddProductGroup
         Dim dr() As DataRow
         Dim drw As DataRow
         Dim lvw As ListViewItem
-        cmbval = Me.cmb_ProductGroup.SelectedIndex
+        cmbval = Val(Convert.ToString(Me.cmb_ProductGroup.SelectedValue))
         Me.lvw.Items.Clear()
 
         ' Applies the same Flage1 filter as cmb_ProductGroup_SelectedIndexChanged.
@@ -157,9 +158,8 @@ Public Class AddProductGroup
         objmst = New W23ACBLL.ProductMaster_BLL()
         objmst.Data_ProductMas.ProductGroupCode = Me.txt_Pcode.Text
         objmst.Data_ProductMas.ProductGroupName = Me.txt_PName.Text
-        ' The category's combo position is stored. This is the same kind of number the list filter
-        ' compares with Flage1; for example, index 2 is saved as 2.
-        objmst.Data_ProductMas.FlagN1 = Me.cmb_Catgry.SelectedIndex
+        ' The category's company id is stored, the number the list filter compares with Flage1.
+        objmst.Data_ProductMas.FlagN1 = CInt(Me.cmb_Catgry.SelectedValue)
         ' Groups are always sent with "Y", whether new or updated.
         objmst.Data_ProductMas.FlagC1 = "Y"
         objmst.AddLogin()
@@ -185,7 +185,7 @@ Public Class AddProductGroup
         objmst.Data_ProductMas.ID = ID
         objmst.Data_ProductMas.ProductGroupCode = Me.txt_Pcode.Text
         objmst.Data_ProductMas.ProductGroupName = Me.txt_PName.Text
-        objmst.Data_ProductMas.FlagN1 = Me.cmb_Catgry.SelectedIndex
+        objmst.Data_ProductMas.FlagN1 = CInt(Me.cmb_Catgry.SelectedValue)
         objmst.Data_ProductMas.FlagC1 = "Y"
         objmst.AddLogin()
         If objmst.Update(webEx) Then
