@@ -45,8 +45,7 @@ Public Class CompanyPrefill
         ' A fresh object per call, so fields this response does not supply are never carried over
         ' from an earlier company.
         ts = New Cls_ComPrefil
-        ' Most recent heading text. It is declared outside both loops, so the heading read last in
-        ' one row is still in force when the first cell of the next row is checked.
+        ' Most recent heading text, read from the first non-empty cell of a row.
         Dim DD1 As String = String.Empty
         Dim strResponse As String = String.Empty
         ' True means the next non-empty cell is read as the value for DD1; False means it is read
@@ -91,9 +90,9 @@ Public Class CompanyPrefill
                     For i = 0 To htmlNode_Cin.ChildNodes.Count - 1
                         If htmlNode_Cin.ChildNodes(i).InnerText.Trim <> "" Then
 
-                            ' Reset per row, so the first non-empty cell of every row is matched
-                            ' against the heading still held in DD1.
-                            Continue_Reading_Td = True
+                            ' Reset per row, so the first non-empty cell of every row is read as
+                            ' its heading and the cell after it as that heading's value.
+                            Continue_Reading_Td = False
 
                             ' Cells of the current row; only non-empty ones change the flag or the
                             ' heading.
@@ -285,7 +284,7 @@ Public Class CompanyPrefill
                                                     End If
                                                 End If
                                             ElseIf DD1 <> "" Then
-                                                Continue_Reading_Td = False
+                                                Continue_Reading_Td = True
                                             End If
                                         End If
                                     End If
