@@ -191,13 +191,12 @@ Public Class DebenturesTransfer
     End Sub
 
     ''' <summary>
-    ''' Builds one pending transfer record for each row from 26 to firstRowNum whose column D is
-    ''' non-blank, and adds each to mgt7BLL. saveExcelToDB later writes them all with Insert. For
-    ''' example, after one validation that found D26 filled, firstRowNum is 26 and only row 26 is
-    ''' read.
+    ''' Builds one pending transfer record for each row from 26 to rowNumberTrnfer, the rows
+    ''' validateExcelData checks, whose column D is non-blank, and adds each to mgt7BLL.
+    ''' saveExcelToDB later writes them all with Insert.
     ''' </summary>
     Private Sub getFromExcel()
-        For rowNum = 26 To firstRowNum
+        For rowNum = 26 To rowNumberTrnfer
             If NullToString(AxSpreadsheet1.ActiveSheet.Range("D" & rowNum).Value).Trim.Length > 0 Then
                 ' An empty column A gives Id 0. The business layer receives whatever Id the row
                 ' had when the sheet was filled.
