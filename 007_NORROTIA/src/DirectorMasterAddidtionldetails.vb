@@ -81,12 +81,12 @@ Partial Public Class DirectorMasterAddidtionldetails
     Friend WithEvents Label24 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Reloads the director details, fills WebCombo1, the registration list and the director list,
-    ''' then stores pDirectorMastId in odv. The final lookup into WebCombo3 depends on odv, so it
-    ''' must stay after that assignment.
+    ''' Stores pDirectorMastId in odv, then loads that director's details and fills WebCombo1, the
+    ''' registration list and the director list. The final lookup into WebCombo3 also reads odv.
     ''' </summary>
     Public Sub SendOption(ByVal pDirectorMastId As Integer)
         Dim odz As Object
+        odv = pDirectorMastId
         Call LoadDirectorDetails()
         A.dv.vpg(WebCombo1)
         Call FillRegistartionNo()
