@@ -23,8 +23,7 @@ Partial Public Class FORMDPT_3
     Friend WithEvents Label123 As System.Windows.Forms.Label
     Friend WithEvents Label124 As System.Windows.Forms.Label
     ''' <summary>
-    ''' Win_Load starts this worker, and that handler also runs on KeyDown, so a key press that
-    ''' reaches the form calls RunWorkerAsync again.
+    ''' Win_Load starts this worker once, when the form loads.
     ''' </summary>
     Friend WithEvents BW As System.ComponentModel.BackgroundWorker
     Friend WithEvents CMCCOPY As System.Windows.Forms.ContextMenuStrip
@@ -85,10 +84,9 @@ Partial Public Class FORMDPT_3
         Application.DoEvents()
     End Sub
     ''' <summary>
-    ''' This handler also handles Me.KeyDown, so it maximizes the form and starts BW on every key
-    ''' press that reaches the form, not only on load.
+    ''' Maximizes the form and starts BW, which loads the data, once on load.
     ''' </summary>
-    Private Sub Win_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load, Me.KeyDown
+    Private Sub Win_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         Me.BW.RunWorkerAsync()
     End Sub
