@@ -36,10 +36,11 @@ Partial Public Class FORMDPT_3
             Dim rismin As Double
             Dim scamin As Double
             ' .Date drops the time of day, so two pickers on the same day never trip this check. A
-            ' day later in n5afca95c7d5190420fa373fe than in n39d286a801db89a2f9790778 does trip
-            ' it. This comparison runs before n39d286a801db89a2f9790778's Checked state is tested,
-            ' so it uses that picker's Value even if the picker is unticked.
-            If n5afca95c7d5190420fa373fe.Value.Date > n39d286a801db89a2f9790778.Value.Date Then
+            ' current-period date (n5afca95c7d5190420fa373fe) a day earlier than the previous-period
+            ' date (n39d286a801db89a2f9790778) does trip it, as its message says. This comparison
+            ' runs before n39d286a801db89a2f9790778's Checked state is tested, so it uses that
+            ' picker's Value even if the picker is unticked.
+            If n5afca95c7d5190420fa373fe.Value.Date < n39d286a801db89a2f9790778.Value.Date Then
                 ne52d9c508c502347344d8c07.SelectedTab = ne77b9a9ae9e30b0dbdb6f510
                 Dim sm1 As DialogResult
                 sm1 = MessageBox.Show("Ditare, data perioadei curente nu poate fi mai mica decît data perioadei precedente !!!", vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
