@@ -1416,7 +1416,7 @@ CREATE TABLE [Form23_Liquidator] (
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
   [FlagN3] DOUBLE DEFAULT 0,
-  [DELETED] TEXT COLLATE NOCASE,
+  [DELETED] INT DEFAULT 0,
   [Data_Form23_ID] INT DEFAULT 0
 );
 
@@ -3464,7 +3464,7 @@ CREATE TABLE [ShareLedgerFolio] (
   [NoofShareInCertific] TEXT COLLATE NOCASE,
   [DistinctiveNoFrom] TEXT COLLATE NOCASE,
   [DistinctiveNoTo] TEXT COLLATE NOCASE,
-  [DateofCertificIssued] DATETIME,
+  [DateofCertificIssued] INT DEFAULT 0,
   [Certific_Details] TEXT COLLATE NOCASE,
   [FlagN1] DOUBLE DEFAULT 0,
   [FlagN2] DOUBLE DEFAULT 0,
@@ -4648,7 +4648,7 @@ CREATE TABLE [tblForm23ResoAgreement] (
   [flagC2] TEXT COLLATE NOCASE,
   [flagN1] DOUBLE DEFAULT 0,
   [flagN2] DOUBLE DEFAULT 0,
-  [DELETED] TEXT COLLATE NOCASE,
+  [DELETED] INT DEFAULT 0,
   [Data_Form23_ID] INT DEFAULT 0
 );
 
