@@ -57,7 +57,7 @@ namespace WebUtilCs.Tests
             return path;
         }
 
-        private string MakePdf(string fileName)
+        private string MakePdf(string fileName, int pages = 1)
         {
             string path = Path.Combine(dir, fileName);
             Document doc = new Document();
@@ -66,6 +66,11 @@ namespace WebUtilCs.Tests
                 PdfWriter.GetInstance(doc, fs);
                 doc.Open();
                 doc.Add(new Paragraph("Form ADT-1"));
+                for (int page = 2; page <= pages; page++)
+                {
+                    doc.NewPage();
+                    doc.Add(new Paragraph("Page " + page));
+                }
                 doc.Close();
             }
             return path;
@@ -89,6 +94,17 @@ namespace WebUtilCs.Tests
             Assert.True(pk.Verify());
             Assert.Equal("Approved", pk.Reason);
             Assert.Contains("CN=Test Signer", pk.SigningCertificate.SubjectDN.ToString());
+            reader.Close();
+        }
+
+        [Fact]
+        public void PageNumberMinusTwoSignsEveryPageInTurn()
+        {
+            string dest = Path.Combine(dir, "pages-signed.pdf");
+            new PDFSigner(MakePdf("pages.pdf", 2), dest, new Cert(MakeP12(), P12Password)).Sign("Approved", "", "Mumbai", true, "", 100, 100, 250, 150, -2);
+
+            PdfReader reader = new PdfReader(dest);
+            Assert.Equal(2, reader.AcroFields.GetSignatureNames().Count);
             reader.Close();
         }
 

@@ -110,11 +110,16 @@ Namespace Bll
             bll.DataShareLedgerFolio.DistinctiveNoFrom = "1001"
             bll.DataShareLedgerFolio.DistinctiveNoTo = "1500"
             bll.DataShareLedgerFolio.NoofShareInCertific = "500"
+            bll.DataShareLedgerFolio.DateofCertificIssued = 20200415
             bll.AddShareLedgerFolio_ParentAdd()
             bll.AddShareLedgerFolio_ToList()
             Dim ex = BrasatiaException.BrasatiaException.getNewObject()
             Assert.True(bll.Insert(ex, CompId), Why(ex))
             Assert.True(ex.InsertedId > 0)
+            ' The id of the row just saved, asked for on a call of its own, and the certificate's issue
+            ' date kept as the date number the ledger screens write and read back.
+            Assert.Equal(CInt(ex.InsertedId), New ShareLedgerFolio_BLL().ReturncurrId(CompId, BrasatiaException.BrasatiaException.getNewObject()))
+            Assert.Equal(20200415, CInt(XmlImport.XmlJobsTests.Rows("select * from ShareLedgerFolio").Rows(0)("DateofCertificIssued")))
 
             ' What the allotment and transfer screens read back from the ledger itself.
             Assert.True(New ShareLedgerFolio_BLL().IsExistShareFolio(5, CompId, BrasatiaException.BrasatiaException.getNewObject()))
@@ -209,6 +214,22 @@ Namespace Bll
             Assert.Single(users)
             Assert.Equal("admin", CStr(users(0)("USERCODE")))
             Assert.Equal("secret", CStr(users(0)("PASSWORD")))
+        End Sub
+
+        <Fact>
+        Public Sub AuditorCommentsSavedTwiceFromOneHolderAreEachStoredOnce()
+            Dim bll As New AuditorComment_BLL
+            Dim ex = BrasatiaException.BrasatiaException.getNewObject()
+            For Each tag As String In {"Fixed assets", "Inventories"}
+                bll.Data_AuditorCmt.comments = "Yes"
+                bll.Data_AuditorCmt.TagName = tag
+                bll.Data_AuditorCmt.Fyear = 2020
+                bll.Data_AuditorCmt.frmtype = "AOC4"
+                bll.AddAuditorComment()
+                Assert.True(bll.Insert(ex, CompId), Why(ex))
+            Next
+            Dim rows = New AuditorComment_BLL().GetData(2020, "AOC4", CompId).Tables(0).Rows
+            Assert.Equal({"Fixed assets", "Inventories"}, rows.Cast(Of DataRow).Select(Function(r) CStr(r("TagName"))).OrderBy(Function(t) t))
         End Sub
     End Class
 End Namespace

@@ -305,5 +305,31 @@ Namespace Dalc
             Assert.True(m_Remote.Form32_DALC_DeleteRec(1, CompId, webex))
             Assert.False(m_Remote.Form32_DALC_DeleteRec(1, CompId, webex))
         End Sub
+
+        <Fact>
+        Public Sub Form23SavedAgainWithoutAResolutionMarksThatResolutionDeleted()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            Dim reso As New Form23_ResoAgreement With {.Type = "R", .ElementName = "Resolution 1"}
+            Dim id As Integer = m_Remote.Form23_Insert(New ArrayList From {New Form23 With {.FYear = 2020}}, New ArrayList From {reso}, New ArrayList, CompId, webex, 0, Nothing, Nothing, Nothing)
+            Assert.True(id > 0, webex.Message)
+            Dim listed As DataRowCollection = m_Remote.Form23_DALC_GetDataForForm23_ResoAgreement(CompId, "R").Tables(0).Rows
+            Assert.Equal(1, listed.Count)
+            Dim resoId As Integer = CInt(listed(0)("ID"))
+
+            ' frm_Form23 hands the ids of the resolutions removed from its list with the form's own id.
+            webex = BrasatiaException.BrasatiaException.getNewObject()
+            Assert.Equal(id, m_Remote.Form23_Insert(New ArrayList From {New Form23 With {.ID = id, .FYear = 2020}}, New ArrayList, New ArrayList, CompId, webex, id, New ArrayList From {resoId}, Nothing, Nothing))
+            Assert.Empty(m_Remote.Form23_DALC_GetDataForForm23_ResoAgreement(CompId, "R").Tables(0).Rows)
+        End Sub
+
+        <Fact>
+        Public Sub Aoc4SaveWithAFailedFormRowWritesNoneOfTheLaterLists()
+            Dim webex = BrasatiaException.BrasatiaException.getNewObject()
+            ' The form row names an id that is not stored, so its update fails; the project row after it must not be kept.
+            Dim missing As New Form_AOC4 With {.Id = 99, .FYear = 2020}
+            Dim project As New Frm_AOC4Ex With {.Fyear = 2020, .CsrProject = "School"}
+            Assert.False(CBool(m_Remote.Insert(New ArrayList From {missing}, New ArrayList From {project}, New ArrayList, New ArrayList, CompId, webex)))
+            Assert.Equal(0, CInt(XmlImport.XmlJobsTests.Rows("select count(*) from Frm_AOC4Ex").Rows(0)(0)))
+        End Sub
     End Class
 End Namespace

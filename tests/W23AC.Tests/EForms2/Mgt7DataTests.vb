@@ -50,9 +50,13 @@ Namespace EForms2
             Assert.Equal("Ram|Sita", CStr(again.Range("L26").Value) & "|" & CStr(again.Range("L27").Value))
             Assert.Equal("'15/06/2023", CStr(again.Range("B27").Value))
             again.Range("L27").Value = "Gita"
+            ' A record typed further down, past blank rows, is saved with the others.
+            again.Range("B30").Value = "01/07/2023"
+            again.Range("D30").Value = "11002001"
+            again.Range("L30").Value = "Hari"
             Field(Of Button)(g, "btn_save").PerformClick()
             Pump()
-            Assert.Equal({"Gita", "Ram"}, Rows("SELECT TranferoeFName FROM tbl_FormMGT7_Debenture ORDER BY TranferoeFName").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+            Assert.Equal({"Gita", "Hari", "Ram"}, Rows("SELECT TranferoeFName FROM tbl_FormMGT7_Debenture ORDER BY TranferoeFName").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         End Sub
         <Fact>
         Public Sub AdditionalDetailsListsTheSavedDirectorsAndAcceptsOneChosen()
