@@ -413,6 +413,8 @@ Namespace Utilities
             Dim reader As New iTextSharp.text.pdf.PdfReader(pdf)
             Assert.Contains("(Board resolution of Acme Private Limited)", Text.Encoding.ASCII.GetString(reader.GetPageContent(1)))
             reader.Close()
+            ' The document converted is left as it was.
+            Assert.Equal("{\rtf1\ansi Board resolution of Acme Private Limited\par}", IO.File.ReadAllText(doc))
         End Sub
     End Class
 End Namespace
