@@ -293,9 +293,9 @@ Partial Public Class frm_Form5
             End If
         Else
             If (Asc(e.KeyChar) > 47) And (Asc(e.KeyChar) < 58) Then
-                e.Handled = True
-            Else
                 e.Handled = False
+            Else
+                e.Handled = True
             End If
         End If
         ' This check comes last, so backspace is always let through whatever the branches above
