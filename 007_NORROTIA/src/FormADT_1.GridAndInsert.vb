@@ -336,7 +336,7 @@ Partial Public Class FormADT_1
                         Exit Function
                     End If
                     If chk_trimestrul.Checked = True Then
-                        If adt1_dg1_DataGridView.Rows(i).Cells(6).Tag = W23ACBLL.CondConstan.ResBY.TVABD.Id Then
+                        If adt1_dg1_DataGridView.Rows(i).Cells(6).Value = W23ACBLL.CondConstan.ResBY.TVABD.Id Then
                             If adt1_dg1_DataGridView.Rows(i).Cells(0).Tag IsNot Nothing Then
                                 Dim llRes As ArrayList = adt1_dg1_DataGridView.Rows(i).Cells(0).Tag
                                 ' The limit is the larger of the remaining count and TrimNumeric.
