@@ -6,7 +6,7 @@ Partial Class FormINC29Capitalstruct
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub rnm() Handles MyBase.Load, bgwnum1.DoWork
+    Private Sub rnm() Handles MyBase.Load
         ' Runs each time one of the events in its Handles clause is raised, and each run makes a
         ' new instance of every control, component and group box and stores it in the form's
         ' fields. Every object is created here before any of them is configured or parented, so
