@@ -171,8 +171,7 @@ Partial Class FrmNonIndividual
         Next
         ListView_Sub.View = View.List : ListView_Sub.SetBounds(10, 10, 600, 100) : page.Controls.Add(ListView_Sub)
         ' The lists ClearAllfields sets to their first entry have no entries anywhere in the code: each gets an empty one,
-        ' chosen now, so that ClearAllfields choosing it raises no change (cmbPSC_Country's would load the subscriber again
-        ' inside the load that cleared, and the first load's wait window would stay open).
+        ' chosen now, so that ClearAllfields choosing it raises no change.
         For Each n As String In "Combo_PSC_PoModVot cmbPSC_Title cmbPSC_Country cmbPsc_Desintigs CmbTrans_Desigs_S cmbTrans_DesigTo_Sub cmbTrans_Desig_Three cmbTrans_Title_Three cmbTrans_Country_Three".Split(" "c)
             DirectCast(Entry(n), ComboBox).Items.Add("") : DirectCast(Entry(n), ComboBox).SelectedIndex = 0
         Next

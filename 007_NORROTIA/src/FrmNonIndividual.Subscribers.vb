@@ -56,10 +56,9 @@ Partial Public Class FrmNonIndividual
     End Sub
 
     ''' <summary>
-    ''' Runs on a list double-click and also on every country selection change, but does nothing
-    ''' unless a list row is selected.
+    ''' Runs on a list double-click, but does nothing unless a list row is selected.
     ''' </summary>
-    Private Sub FillSubscribers() Handles cmbPSC_Country.SelectedIndexChanged
+    Private Sub FillSubscribers()
         Try
             If (ListView_Sub.SelectedItems.Count > 0) Then
                 objDropForm = New frm_wait
