@@ -192,11 +192,10 @@ Partial Public Class Frm_AuditorMaster
         btnsaveFrom.Text = "&Save"
     End Sub
     ''' <summary>
-    ''' Handles any key pressed in the list as well as the close button, so a keystroke in the list
-    ''' also closes the form. If a record was saved during this session and objMaster is set,
+    ''' Handles the close button. If a record was saved during this session and objMaster is set,
     ''' objMaster's auditor data and grid are refreshed first.
     ''' </summary>
-    Private Sub clscall(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstvauditorlist.KeyDown, btnclosebrnch.Click
+    Private Sub clscall(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnclosebrnch.Click
         If mb_IsRecordsave Then
             If Not objMaster Is Nothing Then
                 objMaster.loadauditor()
