@@ -121,11 +121,9 @@ Partial Class Frm_AuditorMaster
         xmlStructureBll = Nothing
     End Sub
     ''' <summary>
-    ''' Button clicks, key presses on the form and form closing all run this same path; neither
-    ''' sender nor e is examined, so the key pressed or the closing reason does not change what
-    ''' happens.
+    ''' Runs when Button1 is clicked; neither sender nor e is examined.
     ''' </summary>
-    Private Sub Fill_List(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, Me.KeyDown, Me.FormClosing
+    Private Sub Fill_List(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' When validation fails nothing else runs: no wait window is shown and the list is not
         ' searched.
         If validate_all() Then
