@@ -234,7 +234,7 @@ Partial Public Class Frm_DirectorMas
 
             Me.txtAddress1.Text = objDir.AddLine1.Trim
             Me.txtAddress2.Text = objDir.AddLine2.Trim
-            If objDir.Country.Trim = "INDIA" Then
+            If objDir.Country.Trim <> "INDIA" Then
                 Me.cmbCountry.Text = "Other"
             ElseIf objDir.Country.Trim = "India" Then
                 Me.cmbCountry.SelectedItem = "India"
