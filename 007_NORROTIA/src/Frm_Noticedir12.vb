@@ -616,10 +616,11 @@ Public Class frm_Noticedir12
                             AddInBookmark(cmb.Tag, actcmbtext)
                         End If
 
-                        ' For this one fixed tag, the selection also supplies the "url" bookmark
+                        ' For the tag of this one fixed key (its text before the first dot, as the
+                        ' combo's Tag is set), the selection also supplies the "url" bookmark
                         ' and a designation looked up from the ItemData1 value. It also loads
                         ' director details for that value and gloCINNo.
-                        If cmb.Tag = "ctl00.ctl00.ctl00.ctl00.ctl00.ctl00.stp_12.dm_1.txt_nodirBuyBackPer" Then
+                        If cmb.Tag = "ctl00.ctl00.ctl00.ctl00.ctl00.ctl00.stp_12.dm_1.txt_nodirBuyBackPer".Split(".")(0) Then
                             If GetrowValue(cmb.SelectedIndex).Trim.Length > 0 Then
                                 AddInBookmark("url", cmb.ItemData.Item(cmb.SelectedIndex))
                                 AddInBookmark("txt_nodirdesignation", GetDesignationName(CInt(cmb.ItemData1.Item(cmb.SelectedIndex))))
