@@ -55,10 +55,10 @@ Partial Public Class Frm_ShareCapital_MGT_7
 
         ' Yes is tested first, so Yes wins if both report Checked. If neither is checked,
         ' DataInput keeps whatever a new FormMGT7 starts with, and the entry is still added.
-        If Me.___n2ecc640698d4b261e06ed01d.Checked Then
+        If rdo1.Checked Then
             _entity.DataInput = My.Resources.Resource_UI.Yes
 
-        ElseIf Me.___n7ca19a2994e0f667ba5e504e.Checked Then
+        ElseIf rdo2.Checked Then
             _entity.DataInput = My.Resources.Resource_UI.No
         End If
 
