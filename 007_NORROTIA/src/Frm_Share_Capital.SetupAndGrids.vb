@@ -98,7 +98,7 @@ Partial Public Class Frm_Share_Capital
         SetControls()
     End Sub
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyDown, dgvIncrease.DataError, dgvIncrease.CellMouseClick, btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvIncrease.DataError, btnClose.Click
         Me.Close()
     End Sub
 
