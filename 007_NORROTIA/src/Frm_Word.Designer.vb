@@ -32,7 +32,7 @@ Partial Class Frm_Word
 
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.FormClosing, MdTreeSorted.MouseDown, MdTreeSorted.KeyDown, MdTreeSorted.CellDoubleClick, SplitContainer1.SplitterMoved, WrkTbs.DoWork
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Word))
