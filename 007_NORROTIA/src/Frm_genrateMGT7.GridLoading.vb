@@ -204,12 +204,12 @@ Partial Public Class Frm_genrateMGT7
     ''' Maximizes the form and hands the loading work to BackgroundWorker1, so the window shows
     ''' before the data arrives.
     ''' </summary>
-    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, DataGridView1.MouseClick, DataGridView1.CellMouseClick, DataGridView1.DataError, DataGridView2.CellValueChanged, txtText4.KeyPress, BackgroundWorker1.DoWork
+    Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView2.EditingControlShowing, DataGridView2.MouseClick, DataGridView2.CellMouseClick, DataGridView2.DataError, btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView2.DataError, btnCancel.Click
         Me.Close()
     End Sub
 
