@@ -206,11 +206,7 @@ Partial Public Class Frm_genrateMGT7
             idx = idx + 1
         Next
     End Sub
-    ''' <summary>
-    ''' Also bound to the worksheet's ClickEvent, so any click on the sheet rewrites these cells
-    ''' from eyb.
-    ''' </summary>
-    Private Sub BindPreviousHoliday() Handles OWC112.ClickEvent
+    Private Sub BindPreviousHoliday()
         ' Blanks columns L, I, C, E, K and B for rows 20 through exf. Column L is cleared here but
         ' never written by this method.
         For i = 20 To exf
