@@ -463,6 +463,7 @@ Public Class Frmregdir
 
             For Each objDirectordetails As Cls_DirectoryPrefil In aryRegdirDetails
                 Dim intRowValue As Integer = Me.grd_InterestDetails.Rows.Add
+                iIndex = intRowValue
                 Me.grd_InterestDetails.Rows(iIndex).Cells(CIN.Index).Value = objDirectordetails.CIN_FCRN
                 Me.grd_InterestDetails.Rows(iIndex).Cells(Column1.Index).Value = ReadData.gstring(objDirectordetails.Company_Name)
 
