@@ -96,10 +96,11 @@ Partial Public Class MdiMain
 
                 If MyVariables.LiveStatus = False Then
                     Dim frmliveupdates As frm_liveupdate
-                    frmliveupdates = New frm_liveupdate
+                    frmliveupdates = Me.Invoke(Function() New frm_liveupdate)
                     Dim dr As DialogResult
-                    ' ShowDialog blocks this worker until the live update dialog closes.
-                    dr = frmliveupdates.ShowDialog
+                    ' Made and shown on the window's own thread; ShowDialog blocks this worker
+                    ' until the live update dialog closes.
+                    dr = Me.Invoke(Function() frmliveupdates.ShowDialog(Me))
                 End If
 
             End If
