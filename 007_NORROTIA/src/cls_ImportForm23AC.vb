@@ -45,11 +45,11 @@ Partial Public Class cls_ImportForm23AC
 
     ''' <summary>
     ''' Returns CopyFile's result when a file is picked. If the dialog is cancelled, it returns the
-    ''' initial True without copying anything.
+    ''' initial False without copying anything.
     ''' </summary>
     Public Function ImportForm23AC() As Boolean
 
-        Dim fileImportStatus As Boolean = True
+        Dim fileImportStatus As Boolean = False
 
         Dim fdlg As New OpenFileDialog()
         fdlg.Title = "XBRL Instance Document Import (*.xbrl)"
@@ -155,9 +155,8 @@ Partial Public Class cls_ImportForm23AC
 
         Dim xmlNdList As XmlNodeList
 
-        ' Continues when a file was copied, and also when the picker was cancelled, in which case
-        ' the existing scratch file is loaded. A False result, meaning the copy failed, goes to
-        ' the message at the end, as does a cancel with no scratch file yet.
+        ' Continues only when a file was copied. A False result, meaning the picker was cancelled
+        ' or the copy failed, goes to the message at the end.
         If ImportForm23AC() = True AndAlso File.Exists(str_importFilePath) Then
 
 
