@@ -192,7 +192,7 @@ Partial Public Class formAOC4
 
         ' This cleanup runs in both branches, and also when checkingForm rejects the input.
         aoc4bl = Nothing
-        frmwaitobj.Dispose()
+        If frmwaitobj IsNot Nothing Then frmwaitobj.Dispose()
         Me.Refresh()
 
     End Sub
