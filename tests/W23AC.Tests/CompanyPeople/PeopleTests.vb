@@ -366,6 +366,10 @@ Namespace CompanyPeople
             Field(Of ComboBox)(reopened, "CmbdirName").SelectedIndex = 0
             Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Managing Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director"},
                          Field(Of DataGridView)(reopened, "grd_InterestDetails").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CIN").Value & "|" & r.Cells("Column1").Value & "|" & r.Cells("Column3").Value))
+            ' Get Details again: the rows loaded stay as they were and the fetched company is added below them.
+            Field(Of Button)(reopened, "btn_GetDetails").PerformClick()
+            Assert.Equal({"U11111MH2001PTC111111|Beta Private Limited|Managing Director", "U22222MH2002PTC222222|Gamma Private Limited|Managing Director", "U11111MH2001PTC111111|Beta Private Limited|Managing Director"},
+                         Field(Of DataGridView)(reopened, "grd_InterestDetails").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("CIN").Value & "|" & r.Cells("Column1").Value & "|" & r.Cells("Column3").Value))
         End Sub
 
         <Fact>
