@@ -410,8 +410,10 @@ Namespace CompanyPeople
             Assert.Equal({"1", "Mehta", "123456", "ABCDE1234F"}, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(i) i.Text))
             Assert.Equal({"Mehta and Co|Mehta|123456|ABCDE1234F"}, Query("select auditor_name, display_name, membership_num, PanNo from AuditorMaster").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
             Assert.Equal("411001|15|180", String.Join("|", Query("select Pin, StateId, CountryID from Address").Rows(0).ItemArray))
-            ' Chosen in the list, the auditor is shown again.
+            ' Chosen in the list, the auditor is shown again; an arrow key in the list leaves the screen open.
             list.Items(0).Selected = True
+            Invoke(list, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            Assert.True(reopened.Visible)
             Invoke(reopened, "fillauditorlist")
             Assert.Equal({"Mehta and Co", "Mehta", "ABCDE1234F", "1 Main Road", "411001", "India", "MAHARASHTRA"},
                          {"wtb_auditor_name", "txtDisplayname", "txtpan", "wtb_address", "txtpin", "cbocountry", "cbostate"}.Select(Function(n) Field(Of Control)(reopened, n).Text))

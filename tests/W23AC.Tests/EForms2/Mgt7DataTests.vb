@@ -85,6 +85,10 @@ Namespace EForms2
             Assert.Equal(3, boxes.Select(Function(b) b.Bounds).Distinct().Count())
             AssertPlaced(Member(Of Button)(f, "BtnSave"))
             boxes(0).Text = "1000" : boxes(2).Text = "77"
+            ' A key pressed on the form leaves the screen open with what was typed.
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.A)})
+            Assert.True(f.Visible)
+            Assert.Equal("1000", boxes(0).Text)
             Member(Of Button)(f, "BtnSave").PerformClick()
             Pump()
             Assert.Contains(m_Closed, Function(m) m.EndsWith(": Data saved successfully."))
