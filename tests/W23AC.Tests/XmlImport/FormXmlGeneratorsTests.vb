@@ -260,8 +260,20 @@ Namespace XmlImport
             Dim frm As New Frm_genrateMGT7
             m_UnderTest.Add(frm)
             frm.SendOption("Equity Capital")
+            ' Its loader, started by the load, runs to its end without an error.
+            Dim loader = DirectCast(GetType(Frm_genrateMGT7).GetProperty("BackgroundWorker1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), System.ComponentModel.BackgroundWorker)
+            Dim loaded As Exception = New TimeoutException()
+            AddHandler loader.RunWorkerCompleted, Sub(s, e) loaded = e.Error
             frm.Show()
             Pump()
+            Assert.Null(loaded)
+            ' A click in the second grid (its tab chosen) leaves the screen open.
+            Field(Of TabControl)(frm, "TabControl1").SelectedTab = Field(Of TabPage)(frm, "TabPage2")
+            Pump(300)
+            Dim secretaries = Field(Of DataGridView)(frm, "DataGridView2")
+            GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(secretaries, {New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+            Pump(300)
+            Assert.False(frm.IsDisposed)
             XmlJobsTests.AssertPlaced(Field(Of Button)(frm, "cmd_Generate"))
             ' Made once, and in the maximised window still below the tab control that grows with it.
             Dim gen = Field(Of Button)(frm, "cmd_Generate")

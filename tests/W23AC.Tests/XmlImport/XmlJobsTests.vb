@@ -427,6 +427,13 @@ Namespace XmlImport
             Assert.Equal(90000.0, CDbl(saved.Rows(1)(1)))
             Assert.Equal(2021, CInt(saved.Rows(1)(2))) ' as at 2022-03-31: the year 2021-22
             Assert.Contains("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
+            ' Imported again with the file picker cancelled: nothing is loaded, the user is told so.
+            m_Messages.Clear()
+            Call New cls_ImportForm23AC().ImportBalanceSheet()
+            Pump(300)
+            Assert.Equal("Please Load the correct XBRL Instance of Form 23", m_Messages.Last())
+            Assert.DoesNotContain("XBRL Instance of Form 23 AC/ACA Loaded Successfully", m_Messages)
+            Assert.Equal(3, Rows("SELECT ElementName FROM FinancialTag WHERE FrmType = 'Form23AC'").Rows.Count)
         End Sub
 
         <Fact>
