@@ -200,8 +200,8 @@ Partial Public Class Frm_ShareHolding
                 Me.c.DataFormMGT7_FIIdtl.DateOfIncrop = 0
             End If
             Me.c.DataFormMGT7_FIIdtl.CountryofIncrop = CStr(NullToValue(Me.WebSpreadsheet1.ActiveSheet("H" & CStr(r)).Value, ""))
-            Me.c.DataFormMGT7_FIIdtl.Noofshare = CDbl(NullToValue(Me.WebSpreadsheet1.ActiveSheet("I" & CStr(r)).Value, "0"))
-            Me.c.DataFormMGT7_FIIdtl.Persentofshare = CDbl(NullToValue(Me.WebSpreadsheet1.ActiveSheet("J" & CStr(r)).Value, "0"))
+            Me.c.DataFormMGT7_FIIdtl.Noofshare = CDbl(NullToValue(Me.WebSpreadsheet1.ActiveSheet("I" & CStr(r)).Value, "H"))
+            Me.c.DataFormMGT7_FIIdtl.Persentofshare = CDbl(NullToValue(Me.WebSpreadsheet1.ActiveSheet("J" & CStr(r)).Value, "H"))
             ' Every field of DataFormMGT7_FIIdtl is assigned on each pass before the add, so no
             ' value from the previous grid row is left behind.
             Me.c.AddDataFormMGT7_FIIdtl()
