@@ -663,7 +663,6 @@ Public Class frm_ACCADT
                                         Tempvalue1 = StrConv(Tempvalue1, VbStrConv.ProperCase)
                                 End Select
                             End If
-                            Tempvalue1 = cobtext.Text
                             AddInBookmark(cobtext.Tag, Tempvalue1)
                         End If
 
