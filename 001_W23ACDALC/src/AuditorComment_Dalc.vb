@@ -175,8 +175,8 @@ Public Class AuditorComment_Dalc
     ''' <returns></returns>
     ''' <remarks></remarks>
 
-    Public Function DeleteRec(ByVal FrmType As String) As Boolean
-        ' Deletes the comments of one form type across every year, inside a transaction. It
+    Public Function DeleteRec(ByVal FYear As Integer, ByVal FrmType As String) As Boolean
+        ' Deletes the comments of one financial year and form type, inside a transaction. It
         ' commits only when at least one row was removed. A form type with no rows returns False
         ' and rolls back.
         Dim OleDbCmd As OleDbCommand
@@ -187,7 +187,8 @@ Public Class AuditorComment_Dalc
                 If objConnection.BeginTransaction() Then
                     OleDbCmd = New OleDbCommand
                     OleDbCmd.CommandType = 1
-                    OleDbCmd.CommandText = "DELETE * FROM AuditorComment WHERE frmtype='" & Replace(FrmType, "'", "''") & "'"
+                    OleDbCmd.CommandText = "DELETE * FROM AuditorComment WHERE Fyear = ? AND frmtype='" & Replace(FrmType, "'", "''") & "'"
+                    OleDbCmd.Parameters.Add(DatabaseSetup.AddParameter("Fyear", FYear, OleDbType.Integer))
                     If objConnection.ExecuteNonQuery(OleDbCmd) > 0 Then
                         blnDeleted = True
                     Else

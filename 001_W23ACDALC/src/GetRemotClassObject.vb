@@ -2320,12 +2320,11 @@ Public Class GetRemotClassObject
 
 #Region "AuditorComment_DALC_DeleteRec"
     ''' <summary>
-    ''' Deletes by form type only, so every year's comments of that type for the company go to
-    ''' DeleteRec together.
+    ''' Deletes the company's comments of one financial year and form type.
     ''' </summary>
-    Public Function AuditorComment_DALC_DeleteRec(ByVal FrmType As String, ByVal CompID As Integer) As Boolean
+    Public Function AuditorComment_DALC_DeleteRec(ByVal FYear As Integer, ByVal FrmType As String, ByVal CompID As Integer) As Boolean
         Dim obj As New AuditorComment_Dalc(CompID)
-        AuditorComment_DALC_DeleteRec = obj.DeleteRec(FrmType)
+        AuditorComment_DALC_DeleteRec = obj.DeleteRec(FYear, FrmType)
         obj.Dispose()
     End Function
 #End Region

@@ -131,16 +131,16 @@ Public Class AuditorComment_BLL
     End Function
 
     ''' <summary>
-    ''' Asks the remote side to delete records for frmType and CompID and returns its answer, or
-    ''' False when no attempt completes.
+    ''' Asks the remote side to delete records for FYear, frmType and CompID and returns its answer,
+    ''' or False when no attempt completes.
     ''' </summary>
-    Public Function DeleteRec(ByVal frmType As String, ByVal CompID As Integer) As Boolean
+    Public Function DeleteRec(ByVal FYear As Integer, ByVal frmType As String, ByVal CompID As Integer) As Boolean
         Dim result As Boolean
         Do
 
             Try
                 ObjDS = New GetRemotClassObject
-                result = ObjDS.AuditorComment_DALC_DeleteRec(frmType, CompID)
+                result = ObjDS.AuditorComment_DALC_DeleteRec(FYear, frmType, CompID)
 
                 Exit Do
             Catch login_ex As SocketException

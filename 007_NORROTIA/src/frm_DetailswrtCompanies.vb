@@ -463,8 +463,8 @@ Public Class frm_DetailswrtCompanies
         Application.DoEvents()
         MsgErrObj = BrasatiaException.BrasatiaException.getNewObject
         oBLLAuditorcomment = New W23ACBLL.AuditorComment_BLL()
-        ' The delete is made by form type and gRoc only; the financial year is not passed.
-        If oBLLAuditorcomment.DeleteRec(mFrmtype, gRoc) Then
+        ' Only the comments of the year worked on are deleted, as the flag is saved for that year.
+        If oBLLAuditorcomment.DeleteRec(mfinyear, mFrmtype, gRoc) Then
             oBLLAuditorcomment = Nothing
             frmWait.Close()
             MessageBox.Show("Records deleted successfully!", gCall_Source, MessageBoxButtons.OK, MessageBoxIcon.Information)

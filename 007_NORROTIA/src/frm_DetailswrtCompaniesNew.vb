@@ -459,8 +459,8 @@ Public Class frm_DetailswrtCompaniesNew
         End If
     End Sub
     ''' <summary>
-    ''' Deletes the AuditorComment rows by form type through DeleteRec, then reports the result in a
-    ''' message box. The caller reloads afterwards.
+    ''' Deletes the AuditorComment rows of the year and form type through DeleteRec, then reports
+    ''' the result in a message box. The caller reloads afterwards.
     ''' </summary>
     Private Sub RecustAudCommentBy()
         obj_frmwait = New frm_wait
@@ -470,7 +470,7 @@ Public Class frm_DetailswrtCompaniesNew
         objWebEx = BrasatiaException.BrasatiaException.getNewObject
         obj_AudComent = New AuditorComment_BLL
 
-        If obj_AudComent.DeleteRec(strFrmType, GetConstr) Then
+        If obj_AudComent.DeleteRec(FYear, strFrmType, GetConstr) Then
             obj_AudComent = Nothing
             obj_frmwait.Close()
             Dim dr As Windows.Forms.DialogResult
