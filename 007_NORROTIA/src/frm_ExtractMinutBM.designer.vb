@@ -5,7 +5,7 @@ Partial Class frm_ExtractMinutBM
     'Può essere modificata in Progettazione Windows Form.  
     'Non modificarla mediante l'editor del codice.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, txtContoLantelix.KeyDown, LvwNote.DragEnter, LvwNote.ItemDrag, LvwNote.MouseDoubleClick
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.ButtonCerca = New System.Windows.Forms.Button()
         Me.ButtonEliminaPratica = New System.Windows.Forms.Button()
