@@ -5,7 +5,7 @@ Partial Public Class frm_Form23
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles lst_attachment.MouseDoubleClick, lst_attachment.KeyDown, bt_add_file.Click
+    Private Sub InitializeComponent()
 
         Dim _Description As New WebControl.CBalloonToolTip
         Dim _MotoreAccensione As New WebControl.CBalloonToolTip
