@@ -78,7 +78,7 @@ Partial Public Class frm_FinParameter
     ''' </summary>
     Private Sub getSPECIFIC_CODE()
         If deltas.Tables("getsubmissionYear") IsNot Nothing Then
-            If deltas.Tables("getsubmissionYear").Rows.Count > 10 Then
+            If deltas.Tables("getsubmissionYear").Rows.Count > 22 Then
                 If FIND_BOX(deltas.Tables("getsubmissionYear").Rows(10)("tagname"), "I") = 1 Or FIND_BOX(deltas.Tables("getsubmissionYear").Rows(13)("tagname"), "I") = 1 Then
                     decimalpontition = 1
                 ElseIf FIND_BOX(deltas.Tables("getsubmissionYear").Rows(15)("tagname"), "I") = 1 Then
