@@ -204,9 +204,8 @@ Partial Public Class frm_FinancialParameNew
     Sub check() Handles btn_check.Click, __n320e5e302b7c4c1bca978524.Click
         If vldsgr.Tables(cls_FnTable.CompanyInfo) IsNot Nothing Then
             If vldsgr.Tables(cls_FnTable.CompanyInfo).Rows.Count > 0 Then
-                ' VB's Or evaluates both operands, so row 11 is read as well as row 0 every time
-                ' this test runs.
-                If (ctrl.CmpTypeName(vldsgr.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 6 Or ctrl.CmpTypeName(vldsgr.Tables(cls_FnTable.CompanyInfo).Rows(11)(cls_FnField.TagName)) = 18) Then
+                ' Row 11 is read only when the table holds it.
+                If (ctrl.CmpTypeName(vldsgr.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 6 OrElse (vldsgr.Tables(cls_FnTable.CompanyInfo).Rows.Count > 11 AndAlso ctrl.CmpTypeName(vldsgr.Tables(cls_FnTable.CompanyInfo).Rows(11)(cls_FnField.TagName)) = 18)) Then
                     vind = 3
                 ElseIf ctrl.CmpTypeName(vldsgr.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 7 Then
                     vind = 3
@@ -264,7 +263,7 @@ Partial Public Class frm_FinancialParameNew
     Sub CheckDbt() Handles rd_lastyear_F.CheckedChanged
         If DSFinancialParameter.Tables(cls_FnTable.CompanyInfo) IsNot Nothing Then
             If DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows.Count > 0 Then
-                If (ctrl.CmpTypeName(DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 6 Or ctrl.CmpTypeName(DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows(11)(cls_FnField.TagName)) = 18) Then
+                If (ctrl.CmpTypeName(DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 6 OrElse (DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows.Count > 11 AndAlso ctrl.CmpTypeName(DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows(11)(cls_FnField.TagName)) = 18)) Then
                     vind = 3
                 ElseIf ctrl.CmpTypeName(DSFinancialParameter.Tables(cls_FnTable.CompanyInfo).Rows(0)(cls_FnField.TagName)) = 7 Then
                     vind = 3
