@@ -257,6 +257,8 @@ Partial Public Class frm_FinancialTagging
             Xpgrid.ActiveSheet.Protection.Enabled = True
             Xpgrid.ActiveSheet.Protection.AllowFormattingColumns = True
             Xpgrid.ActiveSheet.Protection.AllowFormattingRows = True
+            ' The wait window shown for the import closes however the import ends.
+            If Frm_Wait1 IsNot Nothing Then Frm_Wait1.Dispose()
             ' Forces a collection so COM wrappers that are no longer referenced can be finalized.
             GC.Collect()
         End Try
