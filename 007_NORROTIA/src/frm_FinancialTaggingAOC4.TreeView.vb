@@ -135,10 +135,9 @@ Partial Public Class frm_FinancialTaggingAOC4
         setsx()
     End Sub
     ''' <summary>
-    ''' Bound to CellMouseEnter as well, so hovering over a cell also expands the current node and
-    ''' its root-type descendants.
+    ''' The expand-activity menu item expands the current node and its root-type descendants.
     ''' </summary>
-    Private Sub mek_activity(ByVal sender As Object, ByVal e As System.EventArgs) Handles dx_aocftagging.CellMouseEnter, mnu_expandactivity.Click
+    Private Sub mek_activity(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnu_expandactivity.Click
         Me.dx_aocftagging.CurrentNode.Expand()
         expand_activity(Me.dx_aocftagging.CurrentNode)
     End Sub
