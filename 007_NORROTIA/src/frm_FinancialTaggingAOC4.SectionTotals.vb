@@ -219,8 +219,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                 sectionNode.Cells(4).Value = aasu(CStr(totalCurrent))
                 sectionNode.Cells(5).Value = aasu(CStr(totalPrevious))
 
-                tagBll.Data_finTag.ID = 23
-                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(23).Value, ""))
+                tagBll.Data_finTag.ID = 24
+                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(24).Value, ""))
                 tagBll.Data_finTag.FYear = currentFYear
                 tagBll.Data_finTag.ParentElementName = ""
                 tagBll.Data_finTag.AccountName = ""
@@ -228,8 +228,8 @@ Partial Public Class frm_FinancialTaggingAOC4
                 tagBll.Data_finTag.ElementName = aazp(sectionNode.Cells(1).Value)
                 tagBll.AddfinTag()
 
-                tagBll.Data_finTag.ID = 27
-                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(27).Value, ""))
+                tagBll.Data_finTag.ID = 28
+                tagBll.Data_finTag.Amount = CDbl(vxv(sectionNode.Cells(28).Value, ""))
                 tagBll.Data_finTag.FYear = previousFYear
                 tagBll.Data_finTag.ParentElementName = ""
                 tagBll.Data_finTag.AccountName = ""
