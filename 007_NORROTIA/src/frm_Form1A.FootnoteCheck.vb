@@ -23,8 +23,9 @@ Partial Public Class frm_Form1A
     ''' </summary>
     Private Function aaox() As Boolean
         ' notOk feeds the result returned at the very end; it is raised only inside the loop over
-        ' ListView1 further down.
+        ' ListView1 further down. True means a check failed: each Exit Function below returns it.
         Dim notOk As Boolean = False
+        aaox = True
 
         'VALIDATION OF FOOTNOTE SCREEN
         If RadioButton2.Checked = False And RadioButton3.Checked = False Then
