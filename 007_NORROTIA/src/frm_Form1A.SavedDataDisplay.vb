@@ -33,11 +33,10 @@ Partial Public Class frm_Form1A
 
     ''' <summary>
     ''' Returns the form to a blank state by unchecking the choices, clearing every combo selection
-    ''' (index -1) and emptying the text boxes, then continues with aTruong_btl_1. Because this
-    ''' handler also sets rad_daugia_m_truong to False, unchecking that control while it was checked
-    ''' raises CheckedChanged again and runs the reset a second time.
+    ''' (index -1) and emptying the text boxes, then continues with aTruong_btl_1. It handles no
+    ''' event, so choosing an auction option leaves loaded or entered data as it is.
     ''' </summary>
-    Private Sub aTruong_btl() Handles rad_daugia_m_truong.CheckedChanged
+    Private Sub aTruong_btl()
         ' The date is set before the box is unchecked, so a later re-check starts from the current
         ' date rather than from a loaded one.
         chkngaygiaodichtrongky.Value = Date.Now
