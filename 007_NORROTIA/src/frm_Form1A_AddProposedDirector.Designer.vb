@@ -310,7 +310,7 @@ Partial Class frm_Form1A_AddProposedDirector
         '
         Me.cmb_PresentAddrs_State.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmb_PresentAddrs_State.FormattingEnabled = True
-        Me.cmb_PresentAddrs_State.Location = New System.Drawing.Point(162, 51)
+        Me.cmb_PresentAddrs_State.Location = New System.Drawing.Point(355, 72)
         Me.cmb_PresentAddrs_State.Name = "cmb_PresentAddrs_State"
         Me.cmb_PresentAddrs_State.Size = New System.Drawing.Size(129, 21)
         Me.cmb_PresentAddrs_State.TabIndex = 10
@@ -457,7 +457,7 @@ Partial Class frm_Form1A_AddProposedDirector
         '
         Me.lbl_PresentAddrs_State.AutoSize = True
         Me.lbl_PresentAddrs_State.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl_PresentAddrs_State.Location = New System.Drawing.Point(11, 54)
+        Me.lbl_PresentAddrs_State.Location = New System.Drawing.Point(305, 75)
         Me.lbl_PresentAddrs_State.Name = "lbl_PresentAddrs_State"
         Me.lbl_PresentAddrs_State.Size = New System.Drawing.Size(38, 13)
         Me.lbl_PresentAddrs_State.TabIndex = 74
