@@ -25,6 +25,8 @@ Partial Public Class frm_Form2
         ' this line because only the returned DataSet is used below.
         dsData_TO = objBLL_TO.GetData_Form2_Cash(_vvs)
         objBLL_TO = Nothing
+        ' Cleared first, so each change lists the rows once.
+        ListView1.Items.Clear()
 
         ' Three nested guards apply. A missing data set, a missing Form2_ListView table or a table
         ' with zero rows each end the method without adding anything to ListView1.
