@@ -19,6 +19,8 @@ Namespace Financial
         Private WithEvents m_Closer As New Timer With {.Interval = 200}
         Private ReadOnly m_UnderTest As New List(Of Form)
         Private ReadOnly m_Messages As New List(Of String)
+        ' The button a question is answered with, when a test sets one; else it is closed.
+        Private m_Answer As String
 
         Public Sub New()
             m_Folder = Path.Combine(Path.GetTempPath(), "FinancialJobTests_" & Guid.NewGuid().ToString("N"))
@@ -47,7 +49,8 @@ Namespace Financial
                 If Not m_UnderTest.Contains(f) AndAlso Not TypeOf f Is frm_wait Then
                     Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     m_Messages.Add(If(text Is Nothing, String.Join("|", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(text.GetValue(f))))
-                    If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
+                    Dim answer = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) m_Answer IsNot Nothing AndAlso b.Text.Replace("&", "") = m_Answer)
+                    If answer IsNot Nothing Then answer.PerformClick() Else If TypeOf f Is NORROTIA.MdiMain Then f.Dispose() Else f.Close()
                 End If
             Next
         End Sub
@@ -339,6 +342,30 @@ Namespace Financial
             Open(again)
             Assert.Equal("Yes", Field(Of ComboBox)(again, "txt_Fixed_Assets").Text)
             Assert.True(Field(Of RadioButton)(again, "rb_WhthrCmpnyOrderAppl_Yes").Checked)
+
+            ' In another year (chosen at the year dialog) answers are saved, then No is chosen and
+            ' the deletion confirmed: only that year's comments go.
+            ' The year dialog is opened from the main window, whose colours it takes.
+            gg_MdiMain = New MdiMain
+            m_UnderTest.Add(gg_MdiMain)
+            Dim fy As New frm_SelectFyear
+            fy.SendOption()
+            Open(fy)
+            Dim years = Field(Of ComboBox)(fy, "cmb_fyear")
+            years.SelectedIndex = years.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = "2022-2023")
+            Click(fy, "btn_ok")
+            Dim other As New frm_DetailswrtCompanies
+            other.SendOption("AOC-4")
+            Open(other)
+            AnswerAll(other)
+            Click(other, "btn_save")
+            Assert.Equal(15, Rows("SELECT * FROM AuditorComment WHERE Fyear = 2022 AND frmtype = 'AOC-4'").Count)
+            m_Answer = "Yes"
+            Field(Of RadioButton)(other, "rb_WhthrCmpnyOrderAppl_No").Checked = True
+            Settle(800)
+            Assert.Contains("Records deleted successfully!", m_Messages)
+            Assert.Equal(0, Rows("SELECT * FROM AuditorComment WHERE Fyear = 2022 AND frmtype = 'AOC-4'").Count)
+            Assert.Equal(15, Rows("SELECT * FROM AuditorComment WHERE Fyear = 2023 AND frmtype = 'AOC-4'").Count)
         End Sub
 
         ' Each answer of a clause can be chosen, and is shown again: here No.
