@@ -37,6 +37,18 @@ Namespace EForms1
             Assert.Same(tabs.TabPages(9), place.Parent)
             Assert.True(tabs.TabPages(9).ClientRectangle.Contains(place.Bounds) AndAlso place.Width > 0)
             place.Text = "Mumbai"
+            ' Tabbing on from the place box reaches the attachment list (left behind the pages); a key there keeps the form and the text typed.
+            tabs.SelectedIndex = 9
+            Assert.True(place.Focus())
+            Dim attachments = Field(Of ListView)(frm, "lst_attachment")
+            For i = 1 To 20
+                If Not attachments.Focused Then GetType(ContainerControl).GetMethod("ProcessTabKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {True})
+            Next
+            Assert.True(attachments.Focused)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(attachments, {New KeyEventArgs(Keys.A)})
+            Pump()
+            Assert.Equal("Mumbai", Field(Of TextBox)(frm, "ne7cf46a078fed4fafd0b5e3a").Text)
+            Assert.Same(tabs, Field(Of TabControl)(frm, "n332078622e9d44ebffd2e1df"))
             Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Checked = True
             Field(Of DateTimePicker)(frm, "n2b4c342f5433ebe591a1da77").Value = New Date(2020, 6, 15)
             Field(Of TextBox)(frm, "nc555eab45d08845ae9f10d45").Text = "Board resolution"
