@@ -146,7 +146,7 @@ Partial Public Class frm_Form23
     ' turns to the page of the entry and focuses it), the kinds the resolution ("1") and agreement ("2")
     ' rows are saved under; the list values the extra checks look for (msgS18, msgS19) no file holds.
     Private Function j1(ByVal key As String) As String
-        If key = "global.Notification.Save.Failed" Then Return My.Resources.ChkSaveSuccess
+        If key = "global.Notification.Save.Success" Then Return My.Resources.ChkSaveSuccess
         If key.EndsWith(".msgS18") OrElse key.EndsWith(".msgS19") Then Return ""
         If key.Contains(".msgS") Then Return My.Resources.FillNullElement
         Return key

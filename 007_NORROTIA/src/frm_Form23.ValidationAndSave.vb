@@ -322,7 +322,7 @@ Partial Public Class frm_Form23
             Call auh()
             ask.Close()
             Application.DoEvents()
-            MessageBox.Show(j1("global.Notification.Save.Failed"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show(j1("global.Notification.Save.Success"), vvc, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             ' On the failing path the wait window is also closed before the message box shows the
             ' database error text.

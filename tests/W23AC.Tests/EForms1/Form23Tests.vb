@@ -56,11 +56,19 @@ Namespace EForms1
             Assert.Equal("Director", Field(Of ComboBox)(frm, "nca358758f6d27e6cf4527293").Text)
             ' The signatory list is the auditors' list the loader fills, with the first chosen.
             Assert.Equal("Anil Kumar", Field(Of ComboBox)(frm, "n57a811f1ed181bb2fd2786c1").Text)
+            ' The save's notice comes as information, not as a warning (the kind Mono's message box keeps).
+            Dim kinds As New List(Of String)
+            Drive = Function(f)
+                        kinds.Add(CStr(f.GetType().GetField("alert_type", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f)?.ToString()))
+                        Return False
+                    End Function
             Field(Of Button)(frm, "cmdSave").PerformClick()
             Pump()
             Field(Of Button)(frm, "cmdSave").PerformClick()
             Pump()
+            Drive = Nothing
             Assert.Contains("Record saved successfully.", Messages.Last())
+            Assert.Equal("Information", kinds.Last())
             Dim rows = Query("SELECT * FROM tblForm23")
             Assert.Equal(1, rows.Rows.Count)
             Assert.Equal("Mumbai", rows.Rows(0)("dataInput3"))
