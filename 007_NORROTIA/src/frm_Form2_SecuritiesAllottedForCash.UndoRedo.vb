@@ -3,8 +3,8 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
 
     ''' <summary>
     ''' Clears and refills the allotment return's entry controls from one row of the undo list
-    ''' dx.vrw.uc_txt_Form2_SAC_undo, whose row index is held in lbk. UndoFieldValuesAuto runs when
-    ''' text changes in seven boxes. It puts both date pickers on today, sets their ticks and four
+    ''' dx.vrw.uc_txt_Form2_SAC_undo, whose row index is held in lbk. UndoFieldValuesAuto is not
+    ''' run by typing into any box. It puts both date pickers on today, sets their ticks and four
     ''' choice flags from the row, and empties every text box. UndoFieldValuesReDo copies the same
     ''' row's date, flag and text columns back into those controls. Neither method changes lbk, so
     ''' the caller must set it first; if it is never assigned it stays 0, the first row.
@@ -15,17 +15,10 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
 #Region "undo redo functions"
 
     ''' <summary>
-    ''' Runs on every text change in any of these seven boxes, so typing into one of them resets the
-    ''' whole screen. Row lbk must exist and must hold dates that CDate can parse in columns 3 and
-    ''' 4, or the reads below throw.
+    ''' Resets the whole screen from row lbk; typing into a box does not run it. Row lbk must exist
+    ''' and must hold dates that CDate can parse in columns 3 and 4, or the reads below throw.
     ''' </summary>
-    Private Sub UndoFieldValuesAuto() Handles uc_txt_Prescribed2.TextChanged, _
-        uc_txt_Amount_per_Security_of.TextChanged, _
-        uc_txt_allottees.TextChanged, _
-        uc_txt_others1.TextChanged, _
-        uc_txt_Prescribed_mode10.TextChanged, _
-        uc_txt_Conversion_of_warrants2.TextChanged, _
-        uc_txt_others29.TextChanged
+    Private Sub UndoFieldValuesAuto()
         ' The value is set to today before the tick is decided, so a picker that stays ticked
         ' shows today's date, not the stored one.
         uc_dt_DealingDate.Value = Date.Now.Date
@@ -49,9 +42,6 @@ Partial Class frm_Form2_SecuritiesAllottedForCash
         uc_txt_Assences1.Text = ""
         uc_txt_Of_allottees_who_have_signed1.Text = ""
         uc_txt_US.Text = ""
-        ' This box is one the method handles, so clearing it from non-empty text raises
-        ' TextChanged and re-enters the method. The nested pass empties the remaining handled
-        ' boxes, and the re-entry stops once all seven are empty.
         uc_txt_allottees.Text = ""
         uc_txt_US1.Text = ""
         uc_txt_allottees1.Text = ""

@@ -86,6 +86,9 @@ Namespace EForms1
             box.SelectionStart = 5
             GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.H)})
             Assert.Equal("SMITH|5", box.Text & "|" & box.SelectionStart)
+            ' A number typed into an allottees box stays, and the other boxes keep theirs.
+            Field(Of TextBox)(frm, "uc_txt_allottees").Text = "12"
+            Assert.Equal("SMITH|12", box.Text & "|" & Field(Of TextBox)(frm, "uc_txt_allottees").Text)
         End Sub
     End Class
 End Namespace
