@@ -26,9 +26,9 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
 
     ''' <summary>
     ''' Builds or rewrites one list row straight from the controls, with no validation or number
-    ''' parsing, so whatever text is in a box is stored as it stands.
+    ''' parsing, so whatever text is in a box is stored as it stands. Typing into a box does not run it.
     ''' </summary>
-    Private Sub addEditsecuritiesallotted() Handles txtValue29.TextChanged, txtValue09.TextChanged, txtValue01.TextChanged, txtValue21.TextChanged
+    Private Sub addEditsecuritiesallotted()
         ' The empty item created here is replaced by the one Items.Add returns, so every later
         ' SubItems.Add lands on the row that is actually in the list.
         Dim secalt As New ListViewItem()
@@ -230,9 +230,10 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
 
     ''' <summary>
     ''' Returns the inputs to their starting state: both pickers show today and are unchecked, all
-    ''' text is emptied, the check boxes are cleared and the No buttons are unchecked.
+    ''' text is emptied, the check boxes are cleared and the No buttons are unchecked. Typing into a
+    ''' box does not run it.
     ''' </summary>
-    Private Sub resetsecuritiesallotted() Handles txtValue30.TextChanged, txtValue10.TextChanged, txtValue02.TextChanged, txtValue22.TextChanged
+    Private Sub resetsecuritiesallotted()
         ' Date.Now.Date drops the time of day, so the pickers hold midnight of the current date.
         dtpFromDate.Value = Date.Now.Date
         dtpFromDate.Checked = False

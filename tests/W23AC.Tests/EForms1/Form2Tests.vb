@@ -60,6 +60,11 @@ Namespace EForms1
             Field(Of TextBox)(frm, "txt_No_of_Securities_2").Text = "100"
             Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text = "1000"
             Assert.Equal("1000|10", Field(Of TextBox)(frm, "txt_Total_Nominal_2").Text & "|" & Field(Of TextBox)(frm, "txt_Nominal_Per_Security_2").Text)
+            ' Values typed into the value boxes stay, and the others are not emptied.
+            For Each name In {"txtValue03", "txtValue01", "txtValue30"}
+                Field(Of TextBox)(frm, name).Text = "7"
+            Next
+            Assert.Equal("7|7|7", Field(Of TextBox)(frm, "txtValue03").Text & "|" & Field(Of TextBox)(frm, "txtValue01").Text & "|" & Field(Of TextBox)(frm, "txtValue30").Text)
         End Sub
 
         ' A letter typed while the Next link has focus neither runs the next step nor closes the screen.
