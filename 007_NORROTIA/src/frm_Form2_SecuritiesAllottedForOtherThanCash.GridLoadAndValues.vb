@@ -157,12 +157,10 @@ Partial Public Class frm_Form2_SecuritiesAllottedForOtherThanCash
     End Sub
 
     ''' <summary>
-    ''' Besides being called from EquityValues_TextChanged, this runs on changes to the debenture
-    ''' number and totals. It still reads and writes only equity boxes, and does nothing unless
-    ''' chkEquity is checked.
+    ''' Called from EquityValues_TextChanged; changes to the debenture boxes do not run it. It
+    ''' reads and writes only equity boxes, and does nothing unless chkEquity is checked.
     ''' </summary>
-    Private Sub ValidateEquityValues() Handles txtNumberDebenture.TextChanged, txtPremiumTotalDebenture.TextChanged _
-                                             , txtDiscountTotalDebenture.TextChanged, txtNominalTotalDebenture.TextChanged
+    Private Sub ValidateEquityValues()
         If chkEquity.Checked Then
             ' An INSUFFNO count marks nominal per unit and total as INSUFFNO too, an empty count
             ' blanks both, and a numeric count leaves them alone. Premium and discount below

@@ -65,6 +65,12 @@ Namespace EForms1
                 Field(Of TextBox)(frm, name).Text = "7"
             Next
             Assert.Equal("7|7|7", Field(Of TextBox)(frm, "txtValue03").Text & "|" & Field(Of TextBox)(frm, "txtValue01").Text & "|" & Field(Of TextBox)(frm, "txtValue30").Text)
+            ' Typing a debenture count leaves the equity boxes alone: an equity total typed before equity
+            ' was ticked stays.
+            Field(Of TextBox)(frm, "txtNominalTotalEquity").Text = "1000"
+            Field(Of CheckBox)(frm, "chkEquity").Checked = True
+            Field(Of TextBox)(frm, "txtNumberDebenture").Text = "5"
+            Assert.Equal("1000", Field(Of TextBox)(frm, "txtNominalTotalEquity").Text)
         End Sub
 
         ' A letter typed while the Next link has focus neither runs the next step nor closes the screen.
