@@ -8,9 +8,9 @@ Partial Public Class frm_Form8
     ''' </summary>
     Dim form8_wait As frm_wait
     ''' <summary>
-    ''' Business-layer object that takes the staged grid rows and performs the Insert. Only
-    ''' save_btton assigns it, and it is set back to Nothing when that save ends. The grid save
-    ''' routines therefore expect it to exist when they run.
+    ''' Business-layer object that takes the staged grid rows and performs the Insert. save_btton
+    ''' assigns it, and it is set back to Nothing when that save ends. The grid save routines make
+    ''' one of their own when they run with no save running.
     ''' </summary>
     Dim form8_bll As W23ACBLL.Form8_BLL
     ''' <summary>
@@ -450,9 +450,11 @@ Partial Public Class frm_Form8
     ''' Stages every rank-holder row on form8_bll. For each row, Id, Rank and Charegeholder on the
     ''' single Data_Tbl_Rank object are overwritten and then AddRank is called. AddRank must
     ''' therefore take those values before the next row replaces them. This method is also wired to
-    ''' cmb_part8_sel_2.SelectedIndexChanged, and there too it relies on form8_bll already existing.
+    ''' cmb_part8_sel_2.SelectedIndexChanged, and there it stages on a business object of its own.
     ''' </summary>
     Private Sub save_grid_fp_8_details_of_rnk_hldrs() Handles cmb_part8_sel_2.SelectedIndexChanged
+        ' A selection change with no save running stages on a business object of its own.
+        If form8_bll Is Nothing Then form8_bll = New W23ACBLL.Form8_BLL
 
         ' The loop bounds are read from Rows.Count at call time, so rows added or deleted in the
         ' grid are picked up on the next save. With a positive step, an end value below the start
