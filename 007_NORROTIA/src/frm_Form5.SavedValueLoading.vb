@@ -54,20 +54,19 @@ Partial Public Class frm_Form5
                     LoadRadioValue(Me.lblChoice3, Me.rdbChoice3A, Me.rdbChoice3B)
                     LoadRadioValue(Me.lblChoice4, Me.rdbChoice4A, Me.rdbChoice4B)
                     clt(Me.lblChoice5, Me.rdbChoice5A, Me.rdbChoice5B, Me.rdbChoice5C)
-                    ' Every check box call passes an empty key, so the filter becomes the prefix,
-                    ' the group box tag, the joining text, nothing, and the closing quote. Each
-                    ' box therefore matches the same row as the other boxes in its group box.
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag1, "")
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag2, "")
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag3, "")
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag4, "")
+                    ' Each check box passes the code the save stores in FlagC1 for it, so each box
+                    ' reads its own row of its group box.
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag1, A.k.sj(340141))
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag2, A.k.sj(340150))
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag3, A.k.sj(340159))
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag4, A.k.sj(340168))
                     ' Setting chkFlag5 here can raise this same handler while ckx is still set.
                     ' The nested pass repeats the whole fill and clears ckx. The Load calls left
                     ' in the outer pass then find ckx Nothing and return at once.
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag5, "")
-                    LoadCheckValue(Me.grpFlags1, Me.chkFlag6, "")
-                    LoadCheckValue(Me.grpFlags2, Me.chkFlag7, "")
-                    LoadCheckValue(Me.grpFlags2, Me.chkFlag8, "")
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag5, A.k.sj(340177))
+                    LoadCheckValue(Me.grpFlags1, Me.chkFlag6, A.k.sj(340186))
+                    LoadCheckValue(Me.grpFlags2, Me.chkFlag7, A.k.sj(340195))
+                    LoadCheckValue(Me.grpFlags2, Me.chkFlag8, A.k.sj(340202))
                     clv(Me.lblExtra1, Me.nudExtra1)
                     clu(Me.lblExtra2, Me.nudExtra2)
                     clt(Me.lblExtra3, Me.txtExtra3)
@@ -97,14 +96,14 @@ Partial Public Class frm_Form5
                     cls(Me.lblText24, Me.txtText24)
                     cls(Me.lblText25, Me.txtText25)
                     cls(Me.lblText26, Me.txtText26)
-                    cls(Me.grpFlags2, Me.txtFlags2Note1, "")
-                    cls(Me.grpFlags2, Me.txtFlags2Note2, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note1, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note2, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note3, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note4, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note5, "")
-                    cls(Me.grpFlags1, Me.txtFlags1Note6, "")
+                    cls(Me.grpFlags2, Me.txtFlags2Note1, A.k.sj(340209))
+                    cls(Me.grpFlags2, Me.txtFlags2Note2, A.k.sj(340236))
+                    cls(Me.grpFlags1, Me.txtFlags1Note1, A.k.sj(340275))
+                    cls(Me.grpFlags1, Me.txtFlags1Note2, A.k.sj(340296))
+                    cls(Me.grpFlags1, Me.txtFlags1Note3, A.k.sj(340319))
+                    cls(Me.grpFlags1, Me.txtFlags1Note4, A.k.sj(340346))
+                    cls(Me.grpFlags1, Me.txtFlags1Note5, A.k.sj(340367))
+                    cls(Me.grpFlags1, Me.txtFlags1Note6, A.k.sj(340388))
                     cls(Me.lblText27, Me.txtText27)
                     cls(Me.lblText28, Me.txtText28)
                     cls(Me.lblText29, Me.txtText29)
