@@ -34,7 +34,7 @@ Partial Public Class frm_Form5
     ''' </summary>
     Private cku As Integer
 
-    Private Sub clx() Handles __n67df21b268fabeed13b2f2e4.CheckedChanged
+    Private Sub clx()
         ckp = New frm_wait
         ckp.Show()
         ' The save runs synchronously on the UI thread, so DoEvents lets the wait window paint

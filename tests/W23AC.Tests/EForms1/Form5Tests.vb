@@ -11,6 +11,16 @@ Namespace EForms1
         Public Sub Form5SaveRunsItsChecksFirst()
             Launch(Main, "ITRRIT_Form5")
             Dim frm = Opened(Of frm_Form5)()
+            ' Ticking and clearing the first answer box of its group only enables or empties its note; nothing is saved.
+            Messages.Clear()
+            Dim tick = Field(Of CheckBox)(frm, "__n67df21b268fabeed13b2f2e4")
+            Dim note = Field(Of TextBox)(frm, "__n167fa3bd837a7c1db48f1fdd")
+            tick.Checked = True
+            Assert.True(note.Enabled)
+            note.Text = "note"
+            tick.Checked = False
+            Assert.Equal("", note.Text)
+            Assert.Empty(Messages)
             ' Save on an empty screen: the form's first check (the structure choice) answers and nothing is written.
             Messages.Clear()
             Dim save = Field(Of Button)(frm, "btn_save")
