@@ -52,10 +52,11 @@ Partial Public Class frm_Form5
     End Sub
 
     ''' <summary>
-    ''' This method sets chkItem3 and chkItem4 below, so if either value changes, its CheckedChanged
-    ''' event fires during this call, re-entering this method or running ShowXBRL.
+    ''' Resets the controls to their stored marks and empties the text boxes. It handles no event,
+    ''' so ticking chkItem3 keeps the tick and the text typed. This method sets chkItem4 below, so
+    ''' if its value changes, its CheckedChanged event fires during this call and runs ShowXBRL.
     ''' </summary>
-    Private Sub RefreshControl() Handles chkItem3.CheckedChanged
+    Private Sub RefreshControl()
         ' Each picker is reset to the current time before its checkbox state is set from its own
         ' mark.
         dtpDate1.Value = Date.Now

@@ -21,6 +21,12 @@ Namespace EForms1
             tick.Checked = False
             Assert.Equal("", note.Text)
             Assert.Empty(Messages)
+            ' Ticking the item box keeps the tick and the text already typed.
+            Field(Of TextBox)(frm, "txtItem1").Text = "typed"
+            Dim item = Field(Of CheckBox)(frm, "chkItem3")
+            item.Checked = True
+            Assert.True(item.Checked)
+            Assert.Equal("typed", Field(Of TextBox)(frm, "txtItem1").Text)
             ' Save on an empty screen: the form's first check (the structure choice) answers and nothing is written.
             Messages.Clear()
             Dim save = Field(Of Button)(frm, "btn_save")
